@@ -1,0 +1,75 @@
+Namespace RP
+Partial Class frmAccOverViewPop
+    Inherits C1.Win.C1Input.DropDownForm
+
+    Friend WithEvents reportTree As System.Windows.Forms.TreeView
+    Friend WithEvents C1DockingTab2 As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents TotalTab As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents AstTab As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents DetailTab As C1.Win.C1Command.C1DockingTabPage
+    Public WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Public WithEvents txtrsast As System.Windows.Forms.TextBox
+    Public WithEvents SumCredPriceAst As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtPriceAst As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtRemainAst As System.Windows.Forms.TextBox
+    Public WithEvents BtnAstChap As System.Windows.Forms.Button
+    Public WithEvents BtnAstBook As System.Windows.Forms.Button
+    Public WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Public WithEvents txtrsdetail As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtPriceDetail As System.Windows.Forms.TextBox
+    Public WithEvents SumCredPriceDetail As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtRemainDetail As System.Windows.Forms.TextBox
+    Public WithEvents BtnDetailChap As System.Windows.Forms.Button
+    Public WithEvents BtnDetailBook As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Public WithEvents SumCredRemainTotal As System.Windows.Forms.TextBox
+    Public WithEvents SumCredRemainAst As System.Windows.Forms.TextBox
+    Public WithEvents SumCredRemainDetail As System.Windows.Forms.TextBox
+    Friend WithEvents TotalGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents TotalView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents TSel As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TAccCode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TDebtPrice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TCredPrice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TRemainDebt As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TRemainCred As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TRS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TAccDesc As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RPCHKTOTAL As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents AstGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents AstView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ARS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ARemainCred As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ARemainDebt As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ACredPrice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ADebtPrice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents AAccDesc As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents AAccCode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ASel As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RPCHKAST As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents DetailGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents Detailview As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents DRS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DRemainCred As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DRemainDebt As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DCredPrice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DDebtPrice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DAccDesc As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DAccCode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DSel As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RPCHKDET As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RPCHKCOST As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Public WithEvents BtnTotalChapF As System.Windows.Forms.Button
+    Private WithEvents printingSystem1 As DevExpress.XtraPrinting.PrintingSystem
+    Public WithEvents BtnASTChapF As System.Windows.Forms.Button
+    Public WithEvents BtnDETChapF As System.Windows.Forms.Button
+    Friend WithEvents CostTab As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents CostGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents CostView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+End Class
+End Namespace

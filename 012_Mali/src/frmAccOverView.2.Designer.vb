@@ -1,0 +1,51 @@
+Partial Class frmAccOverView
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents cmdFieldRet As System.Windows.Forms.Button
+    Friend WithEvents C1DockingTab1 As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents FilterPanel As C1.Win.C1Command.C1DockingTabPage
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents FinancYear As System.Windows.Forms.TextBox
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToTotal As C1.Win.C1Input.C1DropDownControl
+    Friend WithEvents FromTotal As C1.Win.C1Input.C1DropDownControl
+    Public WithEvents LblGFTot As System.Windows.Forms.Label
+    Public WithEvents LblGTTot As System.Windows.Forms.Label
+    Friend WithEvents ToAsstant As C1.Win.C1Input.C1DropDownControl
+    Friend WithEvents FromAsstant As C1.Win.C1Input.C1DropDownControl
+    Public WithEvents FromDetail As System.Windows.Forms.TextBox
+    Public WithEvents ToDetail As System.Windows.Forms.TextBox
+    Public WithEvents LblGFDet As System.Windows.Forms.Label
+    Public WithEvents LblGTDet As System.Windows.Forms.Label
+    Public WithEvents LblGFAst As System.Windows.Forms.Label
+    Public WithEvents LblGTAst As System.Windows.Forms.Label
+    Public WithEvents FromCost As System.Windows.Forms.TextBox
+    Public WithEvents ToCost As System.Windows.Forms.TextBox
+    Public WithEvents LblGFCost As System.Windows.Forms.Label
+    Public WithEvents LblGTCost As System.Windows.Forms.Label
+    Friend WithEvents reportTree As System.Windows.Forms.TreeView
+    Friend WithEvents C1CommandDock1 As C1.Win.C1Command.C1CommandDock
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents C1DockingTab2 As C1.Win.C1Command.C1DockingTab
+    Friend WithEvents TotalTab As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents AstTab As C1.Win.C1Command.C1DockingTabPage
+    Friend WithEvents DetailTab As C1.Win.C1Command.C1DockingTabPage
+    Public WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Public WithEvents txtrsast As System.Windows.Forms.TextBox
+    Public WithEvents SumCredPriceAst As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtPriceAst As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtRemainAst As System.Windows.Forms.TextBox
+    Public WithEvents BtnAstChap As System.Windows.Forms.Button
+    Public WithEvents BtnAstBook As System.Windows.Forms.Button
+    Public WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Public WithEvents txtrsdetail As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtPriceDetail As System.Windows.Forms.TextBox
+    Public WithEvents SumCredPriceDetail As System.Windows.Forms.TextBox
+    Public WithEvents SumDebtRemainDetail As System.Windows.Forms.TextBox
+    Public WithEvents BtnDetailChap As System.Windows.Forms.Button
+    Public WithEvents BtnDetailBook As System.Windows.Forms.Button
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Public WithEvents SumCredRemainTotal As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmGoodInOut
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents txtTmpBase As System.Windows.Forms.TextBox
+    Public WithEvents txttmpGood As System.Windows.Forms.TextBox
+    Public WithEvents Report1 As AxCrystal.AxCrystalReport
+    Friend WithEvents adcRecDlvTypeSource As System.Windows.Forms.BindingSource
+    Friend WithEvents adcSubRDTypeSource As System.Windows.Forms.BindingSource
+    Friend WithEvents cmbTypeGroups As System.Windows.Forms.ComboBox
+    Friend WithEvents dcmSubType As System.Windows.Forms.ComboBox
+    Friend WithEvents dcmTypeNo As System.Windows.Forms.ComboBox
+    Friend WithEvents dcmInvCode As System.Windows.Forms.ComboBox
+    Friend WithEvents vsfGoodList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents cmdFilter As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdFirst As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdPrevious As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Text1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents cmdLast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CmdRmvFilter As System.Windows.Forms.ToolStripButton
+    Public WithEvents chkSpeed As System.Windows.Forms.CheckBox
+    Friend WithEvents Lcndropdown As C1.Win.C1Input.C1DropDownControl
+    Private WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Private WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Private WithEvents BrCodeControl As DevExpress.XtraEditors.BarCodeControl
+    Private WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Private WithEvents CmdBarcodePrintMain As C1.Win.C1Input.C1SplitButton
+    Friend WithEvents CmdBarcodePrint As C1.Win.C1Input.DropDownItem
+    Friend WithEvents CmdPageSetup As C1.Win.C1Input.DropDownItem
+    Private WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents CmdDocChanges As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdRDViewAllGrid As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuDoc As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents MnuAddRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuDel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MnuDown As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SplitMain As System.Windows.Forms.SplitContainer
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents ChkBarcode As System.Windows.Forms.CheckBox
+    Friend WithEvents SplitBarcode As System.Windows.Forms.SplitContainer
+    Private WithEvents BarCodeControl1 As DevExpress.XtraEditors.BarCodeControl
+    Friend WithEvents MGrid As DevExpress.XtraGrid.GridControl
+End Class

@@ -1,0 +1,186 @@
+Imports System.Data.OleDb
+Imports C1.Win.C1FlexGrid
+Imports System.IO.Ports
+Imports DevExpress.XtraPrinting
+Imports DevExpress.XtraPrintingLinks
+Imports DevExpress.Utils
+
+Imports System.Drawing.Printing
+Imports System.Drawing.Image
+Imports DevExpress.XtraGrid.Views.Base
+Imports Microsoft.VisualBasic.Compatibility.VB6
+Imports System.Drawing.Drawing2D
+
+Imports System.Runtime.InteropServices
+Imports System.Globalization.CultureInfo
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmGoodInOut
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    ''' <summary>
+    ''' Controls declared WithEvents can be named in Handles clauses. Renaming one of these fields
+    ''' means renaming every Handles clause that refers to it.
+    ''' </summary>
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents fraMain As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents GV As DevExpress.XtraGrid.Views.BandedGrid.AdvBandedGridView
+    Friend WithEvents TileViewColumn0 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn12 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents RepositoryItemPictureEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+    Friend WithEvents TileViewColumn1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn3 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn8 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn4 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn5 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn9 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn6 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn7 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn2 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents TileViewColumn11 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents txtGoodCode As Telerik.WinControls.UI.RadAutoCompleteBox
+    Friend WithEvents TlbBatchGen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ExpExcel As System.Windows.Forms.Button
+    Friend WithEvents BandedGridColumn1 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents CmdSel As System.Windows.Forms.Button
+    Friend WithEvents gridBand1 As DevExpress.XtraGrid.Views.BandedGrid.GridBand
+
+    Private IsInitializing As Boolean 'Correct when in Environment.
+
+    ''' <summary>
+    ''' Short holds only -32768 to 32767. Any value stored here must fit that range or the
+    ''' assignment overflows.
+    ''' </summary>
+    Private StartDate As Short
+    ''' <summary>
+    ''' Same Short range limit as StartDate.
+    ''' </summary>
+    Private EndDate As Short
+    Private OldValue As String
+
+    Private TypeGroupsFlag As Boolean
+    Private TypeGroupBaseRetrieveFlag As Boolean
+    Private ProdInfoFlag As Boolean
+    Private goodChange As Boolean
+    Private StockCheckFlag As Boolean ' used for is stock lower than 0 or equal
+
+    Private RSTypeGroups As DataTable
+
+    ''' <summary>
+    ''' Column indexes of the item-line grid. They run without gaps from 1 to 29 and none of them
+    ''' uses index 0. Inserting or removing a column means renumbering every later constant and
+    ''' colLen to match.
+    ''' </summary>
+    Private Const colBaseTypeNo As Short = 1
+    Private Const colBaseYear As Short = 2
+    Private Const colRDBaseNo As Short = 3
+    Private Const colBaseItemRow As Short = 4
+    Private Const colGoodCode As Short = 5
+    Private Const colGoodName As Short = 6
+    Private Const colBatchNo As Short = 7
+    Private Const colBatchyear As Short = 8
+    Private Const colbatchDsc As Short = 9
+    Private Const colStock As Short = 10
+    Private Const colSecondAmount As Short = 11
+    Private Const colSecondUnitName As Short = 12
+    Private Const colAmount As Short = 13
+    Private Const colUnitName As Short = 14
+    Private Const colFee As Short = 15
+    Private Const colPrice As Short = 16
+    Private Const colUnitRatio As Short = 17
+    Private Const colProdGoodCode As Short = 18
+    Private Const colProdBatchNo As Short = 19
+    Private Const colProdBatchYear As Short = 20
+    Private Const colLcnCode As Short = 21
+    Private Const colLcnCodeChap As Short = 22
+    Private Const colRowDesc As Short = 23
+    Private Const colBaseItemID As Short = 24
+    Private Const colItemRow As Short = 25
+    Private Const colIDBaseRD As Short = 26
+    Private Const colGoodSubsString As Short = 27
+    Private Const colMainGoodCode As Short = 28
+    Private Const colLcnID As Short = 29
+    ''' <summary>
+    ''' One past the last column index (colLcnID = 29). Anything sized with colLen therefore covers
+    ''' indexes 0 to 29, column 0 included, so colLen works as the column count.
+    ''' </summary>
+    Private Const colLen As Short = 30
+
+    ''' <summary>
+    ''' Holds a JMPUB.Pub1.enmScreenState value. Its default is the enum member whose value is zero.
+    ''' </summary>
+    Private C_State As JMPUB.Pub1.enmScreenState
+    Public varRdType As Short
+    Public varCallType As JMPUB.Pub1.CallTypeEnum
+    Public mainFilter As String
+    Public DetailFilter As String
+    ''' <summary>
+    ''' Integer, while varRdType is Short. Copying a value from here into a Short field can
+    ''' overflow.
+    ''' </summary>
+    Private OldRDNo As Integer
+    ''' <summary>
+    ''' A class-level Dim is Private. Because the field is WithEvents, assigning a new BindingSource
+    ''' moves any Handles adcRDNo handlers to the new object.
+    ''' </summary>
+    Dim WithEvents adcRDNo As BindingSource
+
+    Private idEstDoc As Integer
+    Private UserAcR As JMPUB.Pub1.typAccess
+    Private UserAcRRDDate As JMPUB.Pub1.typAccess
+
+    ''' <summary>
+    ''' Short, so values outside -32768 to 32767 cannot be stored here.
+    ''' </summary>
+    Public tmpOutCall As Short
+    Public ChangeFlag As Boolean
+    Public rsCurRecDlvType As DataTable
+
+    Private rsTemp As DataTable
+    Private GoodComboList As String
+    Private OldCell As String
+
+    Public Driver As String
+    Public BarNo As String
+    Public Machine As String
+    Public Plak As String
+    ''' <summary>
+    ''' Integer, so any fractional part must be rounded or truncated before it is stored here.
+    ''' </summary>
+    Public Cost As Integer
+    ''' <summary>
+    ''' Integer, with the same rounding rule as Cost.
+    ''' </summary>
+    Public Distance As Integer
+    Private visFlag As Boolean
+    Private oldTypeNo As Short
+
+    Public idRD As Integer
+    Private OldGoodCode As String
+    Private BaseTypeNo_ As Integer
+    Private RDorBase_ As Boolean
+    Private ViewMode As Boolean
+    Private activefilter As Boolean
+    Private PRectangle As System.Drawing.Rectangle
+    ''' <summary>
+    ''' Decimal rather than an integer type, so fractional values are kept exactly and not rounded.
+    ''' </summary>
+    Private _ItemRow As Decimal
+
+    Private originalFormwidth As Integer
+    Private originalFormCollapsed As Integer
+    ''' <summary>
+    ''' A class-level Dim, so this field is Private.
+    ''' </summary>
+    Dim edit As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+End Class

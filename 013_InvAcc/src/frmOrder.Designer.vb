@@ -1,0 +1,50 @@
+Partial Class frmOrder
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents tCompanyDesc As System.Windows.Forms.TextBox
+    Public WithEvents tCompanyCode As System.Windows.Forms.TextBox
+    Public WithEvents tRegisterNumber As System.Windows.Forms.TextBox
+    Public WithEvents tArz As System.Windows.Forms.TextBox
+    Public WithEvents tConvertNumber As System.Windows.Forms.TextBox
+    Public WithEvents tRial As System.Windows.Forms.TextBox
+    Public WithEvents Label12 As System.Windows.Forms.Label
+    Public WithEvents Label23 As System.Windows.Forms.Label
+    Public WithEvents _Label4_2 As System.Windows.Forms.Label
+    Public WithEvents _Label4_3 As System.Windows.Forms.Label
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    Public WithEvents tDate As System.Windows.Forms.MaskedTextBox
+    Public WithEvents tExpireDate As System.Windows.Forms.MaskedTextBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents Label27 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Label32 As System.Windows.Forms.Label
+    Public WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents Label30 As System.Windows.Forms.Label
+    Public WithEvents Label14 As System.Windows.Forms.Label
+    Public WithEvents Label17 As System.Windows.Forms.Label
+    Public WithEvents Label33 As System.Windows.Forms.Label
+    Public WithEvents Label34 As System.Windows.Forms.Label
+    Public WithEvents Label39 As System.Windows.Forms.Label
+    Public WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents PShortCutCompanyCode As System.Windows.Forms.TextBox
+    Public WithEvents PShortCutCompanyDesc As System.Windows.Forms.TextBox
+    Public WithEvents lNumber10 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber9 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber8 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber7 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber5 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber6 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber4 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber1 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber2 As System.Windows.Forms.TextBox
+    Public WithEvents lNumber3 As System.Windows.Forms.TextBox
+    Public WithEvents lDate1 As System.Windows.Forms.MaskedTextBox
+    Public WithEvents lExpireDate1 As System.Windows.Forms.MaskedTextBox
+    Public WithEvents lDate2 As System.Windows.Forms.MaskedTextBox
+    Public WithEvents lExpireDate2 As System.Windows.Forms.MaskedTextBox
+    Public WithEvents lDate3 As System.Windows.Forms.MaskedTextBox
+    Public WithEvents lExpireDate3 As System.Windows.Forms.MaskedTextBox
+    Public WithEvents lDate4 As System.Windows.Forms.MaskedTextBox
+End Class

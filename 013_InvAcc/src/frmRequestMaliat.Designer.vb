@@ -1,0 +1,173 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmRequestMaliat
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+	Public ToolTip1 As System.Windows.Forms.ToolTip
+	Public WithEvents Frame2 As System.Windows.Forms.GroupBox
+	Public WithEvents Text1 As System.Windows.Forms.TextBox
+	Public WithEvents exitbutton As System.Windows.Forms.Button
+	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmRequestMaliat))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.exitbutton = New System.Windows.Forms.Button()
+        Me.Frame2 = New System.Windows.Forms.GroupBox()
+        Me.fgList = New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic()
+        Me.Frame1 = New System.Windows.Forms.GroupBox()
+        Me.ExpExcel = New System.Windows.Forms.Button()
+        Me.Text1 = New System.Windows.Forms.TextBox()
+        Me.OpenFileDialogExcel = New System.Windows.Forms.OpenFileDialog()
+        Me.Frame2.SuspendLayout()
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Frame1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'exitbutton
+        '
+        Me.exitbutton.BackColor = System.Drawing.SystemColors.Control
+        Me.exitbutton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.exitbutton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.exitbutton.Image = CType(resources.GetObject("exitbutton.Image"), System.Drawing.Image)
+        Me.exitbutton.Location = New System.Drawing.Point(11, 11)
+        Me.exitbutton.Name = "exitbutton"
+        Me.exitbutton.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.exitbutton.Size = New System.Drawing.Size(61, 33)
+        Me.exitbutton.TabIndex = 1
+        Me.ToolTip1.SetToolTip(Me.exitbutton, "خروج")
+        Me.exitbutton.UseVisualStyleBackColor = False
+        '
+        'Frame2
+        '
+        Me.Frame2.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame2.Controls.Add(Me.fgList)
+        Me.Frame2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Frame2.Location = New System.Drawing.Point(0, -4)
+        Me.Frame2.Name = "Frame2"
+        Me.Frame2.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Frame2.Size = New System.Drawing.Size(850, 169)
+        Me.Frame2.TabIndex = 3
+        Me.Frame2.TabStop = False
+        '
+        'fgList
+        '
+        Me.fgList.Cols = 9
+        Me.fgList.ColumnInfo = resources.GetString("fgList.ColumnInfo")
+        Me.fgList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fgList.ExplorerBar = C1.Win.C1FlexGrid.Classic.ExplorerBarSettings.flexExSortShow
+        Me.fgList.ExtendLastCol = True
+        Me.fgList.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.fgList.GridColorFixed = System.Drawing.SystemColors.ControlDark
+        Me.fgList.Location = New System.Drawing.Point(3, 16)
+        Me.fgList.Name = "fgList"
+        Me.fgList.NodeClosedPicture = Nothing
+        Me.fgList.NodeOpenPicture = Nothing
+        Me.fgList.OutlineCol = -1
+        Me.fgList.Rows = 2
+        Me.fgList.Size = New System.Drawing.Size(844, 150)
+        Me.fgList.StyleInfo = resources.GetString("fgList.StyleInfo")
+        Me.fgList.TabIndex = 1
+        Me.fgList.TreeColor = System.Drawing.Color.DarkGray
+        Me.fgList.VisualStyle = C1.Win.C1FlexGrid.VisualStyle.Office2007Silver
+        '
+        'Frame1
+        '
+        Me.Frame1.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame1.Controls.Add(Me.ExpExcel)
+        Me.Frame1.Controls.Add(Me.Text1)
+        Me.Frame1.Controls.Add(Me.exitbutton)
+        Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Frame1.Location = New System.Drawing.Point(1, 160)
+        Me.Frame1.Name = "Frame1"
+        Me.Frame1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Frame1.Size = New System.Drawing.Size(846, 108)
+        Me.Frame1.TabIndex = 2
+        Me.Frame1.TabStop = False
+        '
+        'ExpExcel
+        '
+        Me.ExpExcel.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.ExpExcel.Image = CType(resources.GetObject("ExpExcel.Image"), System.Drawing.Image)
+        Me.ExpExcel.Location = New System.Drawing.Point(11, 65)
+        Me.ExpExcel.Name = "ExpExcel"
+        Me.ExpExcel.Size = New System.Drawing.Size(61, 33)
+        Me.ExpExcel.TabIndex = 6
+        Me.ExpExcel.UseVisualStyleBackColor = True
+        '
+        'Text1
+        '
+        Me.Text1.AcceptsReturn = True
+        Me.Text1.BackColor = System.Drawing.SystemColors.Window
+        Me.Text1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me.Text1.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.Text1.ForeColor = System.Drawing.Color.Blue
+        Me.Text1.Location = New System.Drawing.Point(96, 11)
+        Me.Text1.MaxLength = 0
+        Me.Text1.Multiline = True
+        Me.Text1.Name = "Text1"
+        Me.Text1.ReadOnly = True
+        Me.Text1.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.Text1.Size = New System.Drawing.Size(744, 89)
+        Me.Text1.TabIndex = 4
+        Me.Text1.TabStop = False
+        Me.Text1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'OpenFileDialogExcel
+        '
+        Me.OpenFileDialogExcel.DefaultExt = "*.XlSX|*.XLS"
+        Me.OpenFileDialogExcel.Filter = "Excel|*.Xls|Excel 2007|*.Xlsx"
+        Me.OpenFileDialogExcel.Title = "تعیین مسیر فایل اکسل"
+        '
+        'frmRequestMaliat
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(850, 270)
+        Me.Controls.Add(Me.Frame2)
+        Me.Controls.Add(Me.Frame1)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(111, 96)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmRequestMaliat"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Frame2.ResumeLayout(False)
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Frame1.ResumeLayout(False)
+        Me.Frame1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents fgList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend WithEvents ExpExcel As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialogExcel As System.Windows.Forms.OpenFileDialog
+End Class

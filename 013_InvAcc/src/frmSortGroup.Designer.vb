@@ -1,0 +1,170 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSortGroup
+#Region "Windows Form Designer generated code "
+    <System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+    End Sub
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+        If Disposing Then
+            If Not components Is Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(Disposing)
+    End Sub
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+    Public ToolTip1 As System.Windows.Forms.ToolTip
+    Public WithEvents exitbutton As System.Windows.Forms.Button
+    Public WithEvents okbutton As System.Windows.Forms.Button
+    Public WithEvents cmdShow As System.Windows.Forms.Button
+    Public WithEvents cmdShowReport As System.Windows.Forms.Button
+    Public WithEvents Frame1 As System.Windows.Forms.GroupBox
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSortGroup))
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
+        Me.exitbutton = New System.Windows.Forms.Button
+        Me.okbutton = New System.Windows.Forms.Button
+        Me.cmdShow = New System.Windows.Forms.Button
+        Me.cmdShowReport = New System.Windows.Forms.Button
+        Me.Frame1 = New System.Windows.Forms.GroupBox
+        Me.fgList = New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+        Me.Frame1.SuspendLayout()
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'exitbutton
+        '
+        Me.exitbutton.BackColor = System.Drawing.SystemColors.Control
+        Me.exitbutton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.exitbutton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.exitbutton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.exitbutton.Image = CType(resources.GetObject("exitbutton.Image"), System.Drawing.Image)
+        Me.exitbutton.Location = New System.Drawing.Point(14, 210)
+        Me.exitbutton.Name = "exitbutton"
+        Me.exitbutton.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.exitbutton.Size = New System.Drawing.Size(108, 32)
+        Me.exitbutton.TabIndex = 5
+        Me.exitbutton.Text = "انصراف"
+        Me.exitbutton.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
+        Me.exitbutton.UseVisualStyleBackColor = False
+        '
+        'okbutton
+        '
+        Me.okbutton.BackColor = System.Drawing.SystemColors.Control
+        Me.okbutton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.okbutton.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.okbutton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.okbutton.Image = CType(resources.GetObject("okbutton.Image"), System.Drawing.Image)
+        Me.okbutton.Location = New System.Drawing.Point(142, 210)
+        Me.okbutton.Name = "okbutton"
+        Me.okbutton.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.okbutton.Size = New System.Drawing.Size(108, 32)
+        Me.okbutton.TabIndex = 4
+        Me.okbutton.Text = " تائيد"
+        Me.okbutton.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
+        Me.okbutton.UseVisualStyleBackColor = False
+        '
+        'cmdShow
+        '
+        Me.cmdShow.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdShow.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdShow.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.cmdShow.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdShow.Image = CType(resources.GetObject("cmdShow.Image"), System.Drawing.Image)
+        Me.cmdShow.Location = New System.Drawing.Point(387, 210)
+        Me.cmdShow.Name = "cmdShow"
+        Me.cmdShow.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdShow.Size = New System.Drawing.Size(108, 32)
+        Me.cmdShow.TabIndex = 3
+        Me.cmdShow.Text = "نمايش زير گروه"
+        Me.cmdShow.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
+        Me.cmdShow.UseVisualStyleBackColor = False
+        '
+        'cmdShowReport
+        '
+        Me.cmdShowReport.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdShowReport.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdShowReport.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
+        Me.cmdShowReport.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdShowReport.Image = CType(resources.GetObject("cmdShowReport.Image"), System.Drawing.Image)
+        Me.cmdShowReport.Location = New System.Drawing.Point(266, 210)
+        Me.cmdShowReport.Name = "cmdShowReport"
+        Me.cmdShowReport.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdShowReport.Size = New System.Drawing.Size(108, 32)
+        Me.cmdShowReport.TabIndex = 2
+        Me.cmdShowReport.Text = "نمايش گزارشات"
+        Me.cmdShowReport.TextImageRelation = System.Windows.Forms.TextImageRelation.TextBeforeImage
+        Me.cmdShowReport.UseVisualStyleBackColor = False
+        '
+        'Frame1
+        '
+        Me.Frame1.BackColor = System.Drawing.SystemColors.Control
+        Me.Frame1.Controls.Add(Me.fgList)
+        Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Frame1.Location = New System.Drawing.Point(0, -3)
+        Me.Frame1.Name = "Frame1"
+        Me.Frame1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Frame1.Size = New System.Drawing.Size(634, 207)
+        Me.Frame1.TabIndex = 0
+        Me.Frame1.TabStop = False
+        Me.Frame1.Text = " "
+        '
+        'fgList
+        '
+        Me.fgList.BorderStyle = C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum.XpThemes
+        Me.fgList.Cols = 4
+        Me.fgList.ColumnInfo = resources.GetString("fgList.ColumnInfo")
+        Me.fgList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fgList.Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
+        Me.fgList.ExplorerBar = C1.Win.C1FlexGrid.Classic.ExplorerBarSettings.flexExSortShow
+        Me.fgList.ExtendLastCol = True
+        Me.fgList.Font = New System.Drawing.Font("Tahoma", 8.25!)
+        Me.fgList.GridColorFixed = System.Drawing.SystemColors.ControlDark
+        Me.fgList.Location = New System.Drawing.Point(3, 17)
+        Me.fgList.Name = "fgList"
+        Me.fgList.NodeClosedPicture = Nothing
+        Me.fgList.NodeOpenPicture = Nothing
+        Me.fgList.OutlineCol = -1
+        Me.fgList.Rows = 2
+        Me.fgList.Size = New System.Drawing.Size(628, 187)
+        Me.fgList.StyleInfo = resources.GetString("fgList.StyleInfo")
+        Me.fgList.TabIndex = 2
+        Me.fgList.TreeColor = System.Drawing.Color.DarkGray
+        Me.fgList.VisualStyle = C1.Win.C1FlexGrid.VisualStyle.Office2010Silver
+        '
+        'frmSortGroup
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(636, 254)
+        Me.Controls.Add(Me.exitbutton)
+        Me.Controls.Add(Me.okbutton)
+        Me.Controls.Add(Me.cmdShow)
+        Me.Controls.Add(Me.cmdShowReport)
+        Me.Controls.Add(Me.Frame1)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Location = New System.Drawing.Point(3, 22)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmSortGroup"
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "جابجايي گروه ها  در  درختواره "
+        Me.Frame1.ResumeLayout(False)
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents fgList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+#End Region 
+End Class

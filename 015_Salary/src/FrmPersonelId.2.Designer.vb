@@ -1,0 +1,55 @@
+Partial Class FrmPersonelId
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public WithEvents IdNo As System.Windows.Forms.TextBox
+    Public WithEvents Pname As System.Windows.Forms.TextBox
+    Public WithEvents BPlace As System.Windows.Forms.TextBox
+    Public WithEvents _Mariage_0 As System.Windows.Forms.RadioButton
+    Public WithEvents _Mariage_1 As System.Windows.Forms.RadioButton
+    Public WithEvents Frame3 As System.Windows.Forms.Panel
+    Public WithEvents war As System.Windows.Forms.TextBox
+    Public WithEvents Prison As System.Windows.Forms.TextBox
+    Public WithEvents Body As System.Windows.Forms.TextBox
+    Public WithEvents Shahid As System.Windows.Forms.TextBox
+    Public WithEvents _Sex_1 As System.Windows.Forms.RadioButton
+    Public WithEvents _Sex_0 As System.Windows.Forms.RadioButton
+    Public WithEvents Frame2 As System.Windows.Forms.Panel
+    Public WithEvents IdPlace As System.Windows.Forms.TextBox
+    Public WithEvents Religion As System.Windows.Forms.TextBox
+    Public WithEvents Nation As System.Windows.Forms.TextBox
+    Public WithEvents NationalID As System.Windows.Forms.TextBox
+    Public WithEvents ChildNo As System.Windows.Forms.TextBox
+    Public WithEvents NationalZip As System.Windows.Forms.TextBox
+    Public WithEvents _SSTab1_TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents chkClothes As System.Windows.Forms.CheckBox
+    Public WithEvents chkShoe As System.Windows.Forms.CheckBox
+    Public WithEvents Line13 As System.Windows.Forms.Label
+    Public WithEvents Line17 As System.Windows.Forms.Label
+    Public WithEvents Shape1 As System.Windows.Forms.Label
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Public WithEvents Line16 As System.Windows.Forms.Label
+    Public WithEvents Line15 As System.Windows.Forms.Label
+    Public WithEvents Line14 As System.Windows.Forms.Label
+    Public WithEvents Line12 As System.Windows.Forms.Label
+    Public WithEvents Label61 As System.Windows.Forms.Label
+    Public WithEvents Label60 As System.Windows.Forms.Label
+    Public WithEvents fraEquipments As System.Windows.Forms.GroupBox
+    Public WithEvents _SSTab1_TabPage6 As System.Windows.Forms.TabPage
+    Public WithEvents Label56 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage7 As System.Windows.Forms.TabPage
+    Public WithEvents Label55 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage8 As System.Windows.Forms.TabPage
+    Public WithEvents Label54 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage9 As System.Windows.Forms.TabPage
+    Public WithEvents Label53 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage10 As System.Windows.Forms.TabPage
+    Public WithEvents Label52 As System.Windows.Forms.Label
+    Public WithEvents _SSTab1_TabPage11 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Public WithEvents IsAdvance As Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray
+    Public WithEvents Label31 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Label6 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Line8 As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents Mariage As Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray
+    Public WithEvents Sex As Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray
+End Class
