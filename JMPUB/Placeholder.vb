@@ -1,0 +1,3 @@
+' JMPUB: the shared library every part calls.
+Friend Module Placeholder
+End Module

@@ -1,0 +1,2 @@
+// Stand-in for Telerik (see README): only the members the parts call.
+namespace TelerikStub { internal static class Placeholder { } }
