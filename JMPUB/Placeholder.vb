@@ -1,3 +1,0 @@
-' JMPUB: the shared library every part calls.
-Friend Module Placeholder
-End Module

@@ -1,0 +1,38 @@
+' UserAccess: the user's rights on an operation (Z_UserAccess by user type, Z_UserSys for the user's type in a system).
+Public Module UserAccess
+    ' The rights of the logged-in user in the running system, loaded by DefUser.
+    Private Rights As DataTable
+
+    ' Loads the rights of the logged-in user's type in the running system (Reload again on every call when True).
+    Public Sub DefUser(ByVal ConfigFile As String, ByVal UserID As String, Optional ByVal Reload As Boolean = True)
+        If Rights IsNot Nothing And Not Reload Then Exit Sub
+        Rights = SQLLib.SelectX("Select * From Z_UserAccess Where SysCode = " & objConnect.SystemCode & " And UserTypeCode = " & objConnect.UserTypeCode, ErrLevel:=1)
+    End Sub
+
+    ' Rights of the user in the system on the operation; 0 for user or system means the logged-in one. A developer may do all.
+    Public Function AccessRight(ByVal UserCode As Integer, ByVal SysCode As Integer, ByVal OpCode As Integer) As typAccess
+        Dim A As New typAccess With {.OpCode = OpCode}
+        If UserCode = 0 Then UserCode = Val(MyUserCode)
+        If SysCode = 0 Then SysCode = objConnect.SystemCode
+        If objConnect.DeveloperFlag And UserCode = Val(MyUserCode) Then
+            A.IsRead = True : A.IsWrite = True : A.IsMod = True : A.IsDel = True : A.IsReadAll = True : A.IsWriteAll = True
+            Return A
+        End If
+        Dim Rows() As DataRow
+        If Rights IsNot Nothing And UserCode = Val(MyUserCode) And SysCode = objConnect.SystemCode Then
+            Rows = Rights.Select("OpCode = " & OpCode)
+        Else
+            Rows = SQLLib.SelectX("Select A.* From Z_UserAccess A Inner Join Z_UserSys U On A.SysCode = U.SysCode And A.UserTypeCode = U.UserTypeCode" &
+                                  " Where U.UserCode = " & UserCode & " And A.SysCode = " & SysCode & " And A.OpCode = " & OpCode, ErrLevel:=1).Select()
+        End If
+        If Rows.Length = 0 Then Return A
+        Dim R As DataRow = Rows(0)
+        A.IsRead = Flag(R("IsRead")) : A.IsWrite = Flag(R("IsWrite")) : A.IsMod = Flag(R("IsMod")) : A.IsDel = Flag(R("IsDel"))
+        A.IsReadAll = Flag(R("IsReadAll")) : A.IsWriteAll = Flag(R("IsWriteAll"))
+        Return A
+    End Function
+
+    Private Function Flag(ByVal V As Object) As Boolean
+        Return Not IsDBNull(V) AndAlso Val(If(TypeOf V Is Boolean, CInt(V) * -1, V).ToString) <> 0
+    End Function
+End Module

@@ -1,0 +1,37 @@
+' clsFinancYear: the fiscal year in use (A_FinancYearInf row): year, start and end dates as yyyymmdd numbers.
+Public Class clsFinancYear
+    Public Property Financyear As String = ""
+    Public Property StartDate As Integer
+    Public Property EndDate As Integer
+
+    ' Loads the given year; "" loads the year holding today's date, else the latest year.
+    Public Function FinancYearLoad(ByVal Year As String) As Boolean
+        Dim Rs As DataTable
+        If Trim(Year) <> "" Then
+            Rs = SQLLib.UseX("A_FinancYearInf", "FinancYear = '" & Replace(Trim(Year), "'", "''") & "'")
+        Else
+            Dim Today As Integer = DateConvert.DtoN(DateConvert.sdate())
+            Rs = SQLLib.UseX("A_FinancYearInf", "StartDate <= " & Today & " And EndDate >= " & Today, Nothing, "FinancRow Desc")
+            If Rs.Rows.Count = 0 Then Rs = SQLLib.UseX("A_FinancYearInf", "", Nothing, "FinancRow Desc")
+        End If
+        If Rs.Rows.Count = 0 Then Return False
+        Financyear = Trim(Rs.Rows(0)("FinancYear").ToString)
+        StartDate = Val(Rs.Rows(0)("StartDate").ToString)
+        EndDate = Val(Rs.Rows(0)("EndDate").ToString)
+        Return True
+    End Function
+
+    ' 0 when the date text is a valid date inside the year, -1 when invalid, -2 when outside (with a message if ShowMsg).
+    Public Function DateCorrect(ByVal DateText As String, Optional ByVal ShowMsg As Boolean = True) As Integer
+        Dim N As Integer = DateConvert.DtoN(DateText)
+        If N < 0 Then
+            If ShowMsg Then Message.Msg("تاريخ نامعتبر است", MsgBoxStyle.OkOnly)
+            Return -1
+        End If
+        If N < StartDate Or N > EndDate Then
+            If ShowMsg Then Message.Msg("تاريخ خارج از سال مالي " & Financyear & " است", MsgBoxStyle.OkOnly)
+            Return -2
+        End If
+        Return 0
+    End Function
+End Class
