@@ -1,0 +1,886 @@
+// Stand-in for DevExpress.XtraEditors (forms, buttons, labels, panels and the value editors): only the members the parts call.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Globalization;
+using System.Linq;
+using System.Windows.Forms;
+using DevExpress.LookAndFeel;
+using DevExpress.Utils;
+using DevExpress.XtraEditors.Controls;
+using DevExpress.XtraEditors.Mask;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraEditors
+{
+    public enum ImageLocation { Default, TopCenter, TopLeft, TopRight, MiddleCenter, MiddleLeft, MiddleRight, BottomCenter, BottomLeft, BottomRight }
+    public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
+    public enum LabelAutoSizeMode { Default, None, Horizontal, Vertical }
+    public enum LabelLineOrientation { Default, Horizontal, Vertical }
+    public enum RadioGroupItemsLayout { Default, Column, Flow }
+    public enum PopupWidthMode { Default, UseEditorWidth, ContentWidth }
+    public enum SplitPanelVisibility { Both, Panel1, Panel2 }
+    public enum SplitFixedPanel { None, Panel1, Panel2 }
+    public enum FindMode { Default, Always, FindClick }
+    public enum HighlightStyle { Default, Standard, Skinned }
+    public enum BaseButtonImageLocation { Default }
+
+    public class XtraForm : Form
+    {
+        public XtraForm() { }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public bool AllowFormSkin { get; set; }
+        public bool AllowMdiBar { get; set; }
+        public FormShowMode FormShowMode { get; set; }
+        public ImageOptionsForm IconOptions { get; } = new ImageOptionsForm();
+    }
+    public enum FormShowMode { Default, AfterInitialization }
+    public class ImageOptionsForm { public Image Image { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; }
+
+    public class XtraUserControl : UserControl
+    {
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+    }
+
+    public class XtraScrollableControl : ScrollableControl
+    {
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+    }
+
+    public static class XtraMessageBox
+    {
+        public static bool AllowHtmlText { get; set; }
+        public static DefaultBoolean SmartTextWrap { get; set; }
+        public static DialogResult Show(string text) => MessageBox.Show(text);
+        public static DialogResult Show(string text, string caption) => MessageBox.Show(text, caption);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(text, caption, buttons);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
+        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton def) => MessageBox.Show(text, caption, buttons, icon, def);
+        public static DialogResult Show(IWin32Window owner, string text) => MessageBox.Show(owner, text);
+        public static DialogResult Show(IWin32Window owner, string text, string caption) => MessageBox.Show(owner, text, caption);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(owner, text, caption, buttons);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(owner, text, caption, buttons, icon);
+        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton def) => MessageBox.Show(owner, text, caption, buttons, icon, def);
+        public static DialogResult Show(UserLookAndFeel lookAndFeel, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
+    }
+
+    public class StyleController : Component
+    {
+        public StyleController() { }
+        public StyleController(IContainer c) { c?.Add(this); }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public BorderStyles BorderStyle { get; set; }
+    }
+
+    public class SimpleButtonImageOptions
+    {
+        public Image Image { get; set; }
+        public int ImageIndex { get; set; } = -1;
+        public object ImageList { get; set; }
+        public ImageLocation Location { get; set; }
+        public ImageAlignToText ImageToTextAlignment { get; set; }
+        public int ImageToTextIndent { get; set; }
+        public object SvgImage { get; set; }
+        public Size SvgImageSize { get; set; }
+    }
+
+    public class SimpleButton : Button
+    {
+        public SimpleButton() { }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
+        public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
+        public new Image Image { get => base.Image; set { base.Image = value; ImageOptions.Image = value; } }
+        public ImageLocation ImageLocation { get; set; }
+        public BorderStyles ButtonStyle { get; set; }
+        public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
+        public bool AllowHtmlDraw { get; set; }
+        public DefaultBoolean AllowGlyphSkinning { get; set; }
+        public bool ShowFocusRectangle { get; set; }
+        public SuperToolTip SuperTip { get; set; }
+        public string ToolTip { get; set; }
+        public ToolTipController ToolTipController { get; set; }
+        public ToolTipIconType ToolTipIconType { get; set; }
+        public string ToolTipTitle { get; set; }
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            if (base.Image == null && ImageOptions.Image != null) base.Image = ImageOptions.Image;
+            if (base.Image != null && !string.IsNullOrEmpty(Text)) TextImageRelation = TextImageRelation.ImageBeforeText;
+        }
+    }
+
+    public class LabelControl : Label
+    {
+        public LabelControl() { AutoSize = true; }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
+        public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
+        public LabelAutoSizeMode AutoSizeMode { get => mode; set { mode = value; AutoSize = value != LabelAutoSizeMode.None; } }
+        LabelAutoSizeMode mode;
+        public bool AllowHtmlString { get; set; }
+        public bool LineVisible { get; set; }
+        public LabelLineOrientation LineOrientation { get; set; }
+        public Color LineColor { get; set; }
+        public ImageAlignToText ImageAlignToText { get; set; }
+        public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public SuperToolTip SuperTip { get; set; }
+        public string ToolTip { get; set; }
+        public ToolTipController ToolTipController { get; set; }
+        public new BorderStyles BorderStyle { get; set; }
+        public bool ShowLineShadow { get; set; }
+        public event EventHandler<HyperlinkClickEventArgs> HyperlinkClick;
+    }
+    public class HyperlinkClickEventArgs : EventArgs { public string Link { get; set; } public string Text { get; set; } }
+
+    public class PanelControl : Panel, ISupportInitialize
+    {
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public new BorderStyles BorderStyle { get => bs; set { bs = value; base.BorderStyle = value == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None : System.Windows.Forms.BorderStyle.FixedSingle; } }
+        BorderStyles bs;
+        public bool AllowTouchScroll { get; set; }
+        public ContentImageOptions ContentImageOptions { get; } = new ContentImageOptions();
+        public Image ContentImage { get => BackgroundImage; set => BackgroundImage = value; }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+    public class ContentImageOptions { public Image Image { get; set; } }
+
+    public class GroupControl : GroupBox, ISupportInitialize
+    {
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public bool ShowCaption { get; set; } = true;
+        public Locations CaptionLocation { get; set; }
+        public ImageLocation CaptionImageLocation { get; set; }
+        public new BorderStyles BorderStyle { get; set; }
+        public GroupCaptionImageOptions CaptionImageOptions { get; } = new GroupCaptionImageOptions();
+        public Image CaptionImage { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+    public class GroupCaptionImageOptions { public Image Image { get; set; } public ImageLocation Location { get; set; } }
+
+    public class SplitContainerControl : SplitContainer
+    {
+        public SplitContainerControl() { Orientation = Orientation.Horizontal; }
+        public bool Horizontal { get => Orientation == Orientation.Vertical; set => Orientation = value ? Orientation.Vertical : Orientation.Horizontal; }
+        public int SplitterPosition
+        {
+            get => SplitterDistance;
+            set { try { if (value > 0) SplitterDistance = value; } catch (ArgumentException) { } }
+        }
+        public new SplitFixedPanel FixedPanel
+        {
+            get => (SplitFixedPanel)(int)base.FixedPanel;
+            set => base.FixedPanel = (System.Windows.Forms.FixedPanel)(int)value;
+        }
+        public SplitPanelVisibility PanelVisibility
+        {
+            get => Panel1Collapsed ? SplitPanelVisibility.Panel2 : Panel2Collapsed ? SplitPanelVisibility.Panel1 : SplitPanelVisibility.Both;
+            set { Panel1Collapsed = value == SplitPanelVisibility.Panel2; Panel2Collapsed = value == SplitPanelVisibility.Panel1; }
+        }
+        public bool Collapsed { get => Panel1Collapsed || Panel2Collapsed; set { if (value) Panel2Collapsed = true; else Panel1Collapsed = Panel2Collapsed = false; } }
+        public SplitFixedPanel CollapsePanel { get; set; }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public bool ShowCaption { get; set; }
+    }
+
+    // A panel that a PopupContainerEdit shows as its drop-down.
+    public class PopupContainerControl : Panel
+    {
+        public PopupContainerControl() { Visible = false; }
+        public PopupContainerEdit OwnerEdit { get; internal set; }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+    }
+
+    public class ListBoxControl : ListBox
+    {
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public bool HotTrackItems { get; set; }
+    }
+
+    public class CheckedListBoxControl : CheckedListBox
+    {
+        public CheckedListBoxControl() { CheckOnClick = true; }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
+        public new CheckedListBoxItemCollection Items => items ??= Bind();
+        CheckedListBoxItemCollection items;
+        CheckedListBoxItemCollection Bind()
+        {
+            var c = new CheckedListBoxItemCollection();
+            c.Changed = () => { base.Items.Clear(); foreach (var i in c) base.Items.Add(i, i.CheckState); };
+            ItemCheck += (s, e) => { if (e.Index < c.Count) c[e.Index].CheckState = e.NewValue; };
+            return c;
+        }
+        public List<object> CheckedValues() => Items.GetCheckedValues();
+        public void CheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemChecked(i, true); }
+        public void UnCheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemChecked(i, false); }
+    }
+
+    // ---------------------------------------------------------------- value editors
+    // Every editor hosts one WinForms control (Inner) that shows and takes its value; EditValue is the value the code reads.
+    public class BaseEdit : Control, ISupportInitialize
+    {
+        RepositoryItem props;
+        object editValue;
+        bool showing;
+        protected Control Inner { get; private set; }
+
+        public BaseEdit()
+        {
+            props = CreateProperties(); props.Owner = this;
+            var c = CreateInner();
+            if (c != null) Host(c);
+            Size = new Size(100, 20);
+        }
+        protected virtual RepositoryItem CreateProperties() => new RepositoryItem();
+        protected virtual Control CreateInner() => null;
+        public RepositoryItem Properties => props;
+        internal void UseProperties(RepositoryItem item) { props = item; item.Owner = this; OnPropertiesChanged(); }
+        protected void Host(Control c)
+        {
+            Inner = c; c.Dock = DockStyle.Fill; Controls.Add(c);
+            c.KeyDown += (s, e) => { OnKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Enter && EnterMoveNextControl) { Parent?.SelectNextControl(this, !e.Shift, true, true, true); e.Handled = true; } };
+            c.KeyUp += (s, e) => OnKeyUp(e);
+            c.KeyPress += (s, e) => OnKeyPress(e);
+            c.Click += (s, e) => OnClick(e);
+            c.DoubleClick += (s, e) => OnDoubleClick(e);
+            c.MouseDown += (s, e) => OnMouseDown(e);
+            c.MouseUp += (s, e) => OnMouseUp(e);
+            c.MouseMove += (s, e) => OnMouseMove(e);
+            c.MouseEnter += (s, e) => OnMouseEnter(e);
+            c.MouseLeave += (s, e) => OnMouseLeave(e);
+            c.GotFocus += (s, e) => base.OnGotFocus(e);
+            c.LostFocus += (s, e) => base.OnLostFocus(e);
+            c.TextChanged += (s, e) => OnTextChanged(e);
+        }
+        protected override void OnGotFocus(EventArgs e) { if (Inner != null && Inner.CanFocus && !Inner.Focused) Inner.Focus(); else base.OnGotFocus(e); }
+        public new bool Focus() => Inner != null && Inner.CanFocus ? Inner.Focus() : base.Focus();
+        public new bool Focused => base.Focused || (Inner?.ContainsFocus ?? false);
+        public override string Text { get => Inner != null ? Inner.Text : base.Text; set { if (Inner != null) Inner.Text = value; else base.Text = value; } }
+        public override Color BackColor { get => Inner?.BackColor ?? base.BackColor; set { base.BackColor = value; if (Inner != null) Inner.BackColor = value; } }
+        public override Color ForeColor { get => Inner?.ForeColor ?? base.ForeColor; set { base.ForeColor = value; if (Inner != null) Inner.ForeColor = value; } }
+        public override ContextMenuStrip ContextMenuStrip { get => base.ContextMenuStrip; set { base.ContextMenuStrip = value; if (Inner != null) Inner.ContextMenuStrip = value; } }
+
+        public virtual object EditValue { get => editValue; set => SetEditValue(value, true); }
+        public object OldEditValue { get; private set; }
+        internal void SetEditValue(object value, bool show)
+        {
+            if (Equals(editValue, value)) { if (show) Show(); return; }
+            var ch = new ChangingEventArgs(editValue, value);
+            OnEditValueChanging(ch);
+            if (ch.Cancel) { Show(); return; }
+            OldEditValue = editValue; editValue = ch.NewValue; IsModified = true;
+            if (show || !Equals(ch.NewValue, value)) Show();
+            OnEditValueChanged();
+        }
+        void Show() { showing = true; try { ShowValue(); } finally { showing = false; } }
+        // Writes EditValue into the hosted control.
+        protected virtual void ShowValue() { }
+        // The hosted control took a new value from the user.
+        protected void UserChanged(object value) { if (!showing) SetEditValue(value, false); }
+        protected bool Showing => showing;
+        protected virtual void OnEditValueChanging(ChangingEventArgs e) { EditValueChanging?.Invoke(this, e); props.RaiseEditValueChanging(this, e); }
+        protected virtual void OnEditValueChanged() { EditValueChanged?.Invoke(this, EventArgs.Empty); props.RaiseEditValueChanged(this, EventArgs.Empty); }
+        public event EventHandler EditValueChanged;
+        public event ChangingEventHandler EditValueChanging;
+        // Settings (Properties) changed: show them.
+        protected internal virtual void OnPropertiesChanged() { if (Inner is TextBoxBase t) t.ReadOnly = props.ReadOnly; Show(); }
+        public virtual string DisplayText => props.GetDisplayText(editValue);
+        public bool ReadOnly { get => props.ReadOnly; set => props.ReadOnly = value; }
+        public bool IsModified { get; set; }
+        public bool EnterMoveNextControl { get; set; }
+        public string ErrorText { get => errorText; set { errorText = value; ErrorTip.SetToolTip(this, value); } }
+        string errorText;
+        static readonly ToolTip ErrorTip = new ToolTip();
+        public Image ErrorImage { get; set; }
+        public ErrorIconAlignment ErrorIconAlignment { get; set; }
+        public string ToolTip { get; set; }
+        public string ToolTipTitle { get; set; }
+        public ToolTipIconType ToolTipIconType { get; set; }
+        public SuperToolTip SuperTip { get; set; }
+        public ToolTipController ToolTipController { get; set; }
+        public StyleController StyleController { get; set; }
+        public object MenuManager { get; set; }
+        public bool AutoSizeInLayoutControl { get; set; }
+        public BorderStyles BorderStyle { get; set; }
+        public DefaultBoolean AllowHtmlTextInToolTip { get; set; }
+        public bool InplaceType { get; set; }
+        public bool IsEditorActive => Focused;
+        public bool DoValidate() { var e = new CancelEventArgs(); OnValidating(e); if (!e.Cancel) OnValidated(EventArgs.Empty); return !e.Cancel; }
+        public virtual void SelectAll() { if (Inner is TextBoxBase t) t.SelectAll(); else if (Inner is ComboBox c) c.SelectAll(); }
+        public virtual void Reset() => EditValue = null;
+        public void RefreshEditValue() => Show();
+        public void SendKey(object message, KeyPressEventArgs e) { }
+        public void BeginInit() { }
+        public void EndInit() => Show();
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) props.RaiseKeyDown(this, e); }
+        protected override void OnKeyUp(KeyEventArgs e) { base.OnKeyUp(e); props.RaiseKeyUp(this, e); }
+        protected override void OnKeyPress(KeyPressEventArgs e) { base.OnKeyPress(e); if (!e.Handled) props.RaiseKeyPress(this, e); }
+        protected override void OnClick(EventArgs e) { base.OnClick(e); props.RaiseClick(this, e); }
+        protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); props.RaiseDoubleClick(this, e); }
+        protected override void OnMouseDown(MouseEventArgs e) { base.OnMouseDown(e); props.RaiseMouseDown(this, e); }
+        protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); props.RaiseMouseUp(this, e); }
+        protected override void OnEnter(EventArgs e) { base.OnEnter(e); props.RaiseEnter(this, e); }
+        protected override void OnLeave(EventArgs e) { base.OnLeave(e); props.RaiseLeave(this, e); }
+        protected override void OnValidating(CancelEventArgs e) { base.OnValidating(e); props.RaiseValidating(this, e); }
+        protected override void OnValidated(EventArgs e) { base.OnValidated(e); props.RaiseValidated(this, e); }
+        protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
+    }
+
+    public class TextEdit : BaseEdit
+    {
+        public TextEdit()
+        {
+            if (Inner is TextBox b)
+            {
+                b.TextChanged += (s, e) => UserChanged(ParseText(b.Text));
+                b.KeyPress += (s, e) => MaskKey(b, e);
+                b.Leave += (s, e) => { if (Properties.Mask.MaskType == MaskType.Numeric) RefreshEditValue(); };
+            }
+        }
+        protected override RepositoryItem CreateProperties() => new RepositoryItemTextEdit();
+        protected override Control CreateInner() => new TextBox();
+        public new RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)base.Properties;
+        public TextBoxBase MaskBox => Inner as TextBoxBase;
+        protected TextBox Box => Inner as TextBox;
+        public int SelectionStart { get => Box?.SelectionStart ?? 0; set { if (Box != null) Box.SelectionStart = value; } }
+        public int SelectionLength { get => Box?.SelectionLength ?? 0; set { if (Box != null) Box.SelectionLength = value; } }
+        public string SelectedText { get => Box?.SelectedText ?? ""; set { if (Box != null) Box.SelectedText = value; } }
+        public void Select(int start, int length) => Box?.Select(start, length);
+        public void DeselectAll() => Box?.DeselectAll();
+        public void Copy() => Box?.Copy();
+        public void Paste() => Box?.Paste();
+        public void Cut() => Box?.Cut();
+        public void Undo() => Box?.Undo();
+        public void ScrollToCaret() => Box?.ScrollToCaret();
+        public HorzAlignment TextAlign { get; set; }
+        protected override void ShowValue()
+        {
+            if (Box == null) return;
+            var v = Properties.RaiseFormat(EditValue);
+            Box.Text = Box.Focused && !(Properties.Mask.MaskType == MaskType.Numeric && RepositoryItemTextEdit.IsNumber(v)) ? Convert.ToString(v) : Properties.GetDisplayText(v);
+        }
+        protected internal override void OnPropertiesChanged()
+        {
+            if (Box != null)
+            {
+                Box.MaxLength = Properties.MaxLength > 0 ? Properties.MaxLength : 32767;
+                Box.CharacterCasing = Properties.CharacterCasing;
+                Box.PasswordChar = Properties.PasswordChar;
+                Box.UseSystemPasswordChar = Properties.UseSystemPasswordChar;
+            }
+            base.OnPropertiesChanged();
+        }
+        static string Latin(string t)
+        {
+            var c = t.ToCharArray();
+            for (int i = 0; i < c.Length; i++)
+            {
+                if (c[i] >= '\u06F0' && c[i] <= '\u06F9') c[i] = (char)('0' + c[i] - '\u06F0');
+                else if (c[i] >= '\u0660' && c[i] <= '\u0669') c[i] = (char)('0' + c[i] - '\u0660');
+            }
+            return new string(c);
+        }
+        protected virtual object ParseText(string text)
+        {
+            object v = text;
+            var m = Properties.Mask;
+            if (m.MaskType == MaskType.Numeric)
+                v = text.Trim() == "" ? null : decimal.TryParse(Latin(text), NumberStyles.Number | NumberStyles.AllowCurrencySymbol, CultureInfo.CurrentCulture, out var d) ? d : (object)text;
+            else if (m.MaskType == MaskType.DateTime || m.MaskType == MaskType.DateTimeAdvancingCaret)
+                v = text.Trim() == "" ? null : DateTime.TryParseExact(text, m.EditMask, CultureInfo.CurrentCulture, DateTimeStyles.None, out var dt) || DateTime.TryParse(text, out dt) ? dt : (object)text;
+            return Properties.RaiseParse(v);
+        }
+        void MaskKey(TextBox b, KeyPressEventArgs e)
+        {
+            var m = Properties.Mask;
+            if (char.IsControl(e.KeyChar) || Properties.ReadOnly) return;
+            if (m.MaskType == MaskType.Numeric)
+            {
+                var sep = CultureInfo.CurrentCulture.NumberFormat;
+                bool ok = char.IsDigit(e.KeyChar) || e.KeyChar == '-' || sep.NumberDecimalSeparator.IndexOf(e.KeyChar) >= 0 || sep.NumberGroupSeparator.IndexOf(e.KeyChar) >= 0;
+                e.Handled = !ok;
+            }
+            else if (m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask))
+            {
+                string mask = m.EditMask.Replace("\\", "");
+                int pos = b.SelectionStart;
+                if (pos >= mask.Length) { e.Handled = true; return; }
+                while (pos < mask.Length && "09#L?&CAa".IndexOf(mask[pos]) < 0) { b.SelectedText = mask[pos].ToString(); pos++; }
+                if (pos >= mask.Length) { e.Handled = true; return; }
+                char k = mask[pos];
+                e.Handled = (k == '0' || k == '9') && !char.IsDigit(e.KeyChar) || (k == 'L' || k == '?') && !char.IsLetter(e.KeyChar);
+            }
+        }
+    }
+
+    public class ButtonEdit : TextEdit
+    {
+        readonly List<Button> buttons = new List<Button>();
+        public ButtonEdit() { }
+        protected override RepositoryItem CreateProperties() => new RepositoryItemButtonEdit();
+        public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)base.Properties;
+        public event ButtonPressedEventHandler ButtonClick, ButtonPressed;
+        protected internal override void OnPropertiesChanged()
+        {
+            foreach (var b in buttons) { Controls.Remove(b); b.Dispose(); }
+            buttons.Clear();
+            if (Properties.TextEditStyle != TextEditStyles.HideTextEditor)
+                foreach (var eb in Properties.Buttons.Where(x => x.Visible).Reverse())
+                {
+                    var b = new Button { Text = eb.Image == null ? eb.Glyph : "", Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 20, Dock = eb.IsLeft ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
+                    b.Click += (s, e) => PerformClick(eb);
+                    Controls.Add(b); buttons.Add(b);
+                }
+            if (Inner != null) { Inner.SendToBack(); Inner.BringToFront(); }
+            if (Box != null && Properties.TextEditStyle == TextEditStyles.DisableTextEditor) Box.ReadOnly = true;
+            base.OnPropertiesChanged();
+            if (Box != null && Properties.TextEditStyle == TextEditStyles.DisableTextEditor) Box.ReadOnly = true;
+        }
+        public void PerformClick(EditorButton button)
+        {
+            if (Properties.ReadOnly && !(this is PopupBaseEdit)) { }
+            var e = new ButtonPressedEventArgs(button);
+            OnButtonPressed(e);
+            OnClickButton(e);
+        }
+        protected virtual void OnButtonPressed(ButtonPressedEventArgs e) { ButtonPressed?.Invoke(this, e); Properties.RaiseButtonPressed(this, e); }
+        protected virtual void OnClickButton(ButtonPressedEventArgs e) { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); }
+    }
+
+    public class PopupBaseEdit : ButtonEdit
+    {
+        ToolStripDropDown drop;
+        protected override RepositoryItem CreateProperties() => new RepositoryItemPopupBase();
+        public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)base.Properties;
+        public event CancelEventHandler QueryPopUp, QueryCloseUp;
+        public event EventHandler Popup;
+        public event CloseUpEventHandler CloseUp;
+        public event ClosedEventHandler Closed;
+        public bool IsPopupOpen => drop != null && drop.Visible;
+        protected override void OnClickButton(ButtonPressedEventArgs e)
+        {
+            base.OnClickButton(e);
+            var k = e.Button.Kind;
+            if (k == ButtonPredefines.Combo || k == ButtonPredefines.DropDown || k == ButtonPredefines.Down) { if (IsPopupOpen) ClosePopup(); else ShowPopup(); }
+        }
+        // The control the drop-down shows; null when this editor has none.
+        protected virtual Control CreatePopupControl() => null;
+        // The value the drop-down gives when it closes.
+        protected virtual object PopupValue(Control popup) => EditValue;
+        public virtual void ShowPopup()
+        {
+            if (Properties.ReadOnly || !Enabled) return;
+            var q = new CancelEventArgs(); QueryPopUp?.Invoke(this, q); Properties.RaiseQueryPopUp(this, q);
+            if (q.Cancel) return;
+            var c = CreatePopupControl();
+            if (c == null) return;
+            drop = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
+            var host = new ToolStripControlHost(c) { AutoSize = false, Size = c.Size, Margin = Padding.Empty, Padding = Padding.Empty };
+            drop.Items.Add(host);
+            drop.Closed += (s, e) => FinishPopup(c, e.CloseReason != ToolStripDropDownCloseReason.Keyboard);
+            Popup?.Invoke(this, EventArgs.Empty); Properties.RaisePopup(this);
+            drop.Show(this, new Point(0, Height));
+        }
+        void FinishPopup(Control c, bool accept)
+        {
+            var d = drop; drop = null;
+            var a = new CloseUpEventArgs(PopupValue(c), accept);
+            CloseUp?.Invoke(this, a); Properties.RaiseCloseUp(this, a);
+            if (a.AcceptValue) EditValue = a.Value;
+            var ce = new ClosedEventArgs(accept ? PopupCloseMode.Normal : PopupCloseMode.Cancel);
+            Closed?.Invoke(this, ce); Properties.RaiseClosed(this, ce);
+            d?.Items.Clear();
+            d?.Dispose();
+        }
+        public virtual void ClosePopup() => drop?.Close(ToolStripDropDownCloseReason.CloseCalled);
+        public void CancelPopup() => drop?.Close(ToolStripDropDownCloseReason.Keyboard);
+    }
+
+    // Editors whose hosted control is a ComboBox (item list or data source rows).
+    public class ListEditBase : PopupBaseEdit
+    {
+        protected ComboBox Combo => (ComboBox)Inner;
+        public ListEditBase()
+        {
+            Combo.SelectedIndexChanged += (s, e) => { if (Showing) return; UserChanged(ItemValue(Combo.SelectedIndex)); OnSelectedIndexChanged(); };
+            Combo.TextUpdate += (s, e) => { if (Combo.DropDownStyle == ComboBoxStyle.DropDown && Combo.SelectedIndex < 0) UserChanged(Combo.Text); };
+        }
+        protected override Control CreateInner() => new ComboBox { DropDownStyle = ComboBoxStyle.DropDown, IntegralHeight = false };
+        public event EventHandler SelectedIndexChanged, SelectedValueChanged;
+        protected virtual void OnSelectedIndexChanged() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); (base.Properties as RepositoryItemComboBox)?.RaiseSelectedIndexChanged(this); }
+        protected virtual IList ItemSource => new object[0];
+        protected virtual object ItemValue(int index) => index >= 0 && index < ItemSource.Count ? ValueOf(ItemSource[index]) : (Combo.DropDownStyle == ComboBoxStyle.DropDown ? Combo.Text : null);
+        protected virtual object ValueOf(object item) => item is ImageComboBoxItem i ? i.Value : item;
+        protected virtual int IndexOfValue(object value) { var l = ItemSource; for (int i = 0; i < l.Count; i++) if (ValueCompare.Same(ValueOf(l[i]), value)) return i; return -1; }
+        protected virtual void FillItems() { Combo.Items.Clear(); foreach (var i in ItemSource) Combo.Items.Add(i); }
+        protected virtual ComboBoxStyle ComboStyle => Properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
+        protected internal override void OnPropertiesChanged()
+        {
+            if (Inner == null) return;
+            Combo.BeginUpdate();
+            Combo.DropDownStyle = ComboStyle;
+            Combo.MaxDropDownItems = Math.Max(1, (base.Properties as RepositoryItemComboBox)?.DropDownRows ?? (base.Properties as RepositoryItemLookUpEditBase)?.DropDownRows ?? 7);
+            FillItems();
+            Combo.EndUpdate();
+            Combo.Enabled = !base.Properties.ReadOnly;
+            RefreshEditValue();
+        }
+        protected override void ShowValue()
+        {
+            int i = IndexOfValue(EditValue);
+            if (Combo.SelectedIndex != i) Combo.SelectedIndex = i;
+            if (i < 0) Combo.Text = Combo.DropDownStyle == ComboBoxStyle.DropDown ? Convert.ToString(EditValue) : "";
+        }
+        public int SelectedIndex
+        {
+            get => Combo.SelectedIndex;
+            set { if (value >= -1 && value < Combo.Items.Count) { Combo.SelectedIndex = value; } }
+        }
+        public object SelectedItem
+        {
+            get => Combo.SelectedIndex >= 0 ? ItemSource[Combo.SelectedIndex] : null;
+            set => SelectedIndex = ItemSource.IndexOf(value);
+        }
+        public override void ShowPopup() => Combo.DroppedDown = true;
+        public override void ClosePopup() => Combo.DroppedDown = false;
+    }
+
+    public class ComboBoxEdit : ListEditBase
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemComboBox();
+        public new RepositoryItemComboBox Properties => (RepositoryItemComboBox)base.Properties;
+        protected override IList ItemSource => Properties.Items;
+    }
+
+    public class ImageComboBoxEdit : ComboBoxEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemImageComboBox();
+        public new RepositoryItemImageComboBox Properties => (RepositoryItemImageComboBox)base.Properties;
+        protected override ComboBoxStyle ComboStyle => ComboBoxStyle.DropDownList;
+    }
+
+    public class LookUpEditBase : ListEditBase
+    {
+        IList rows = new object[0];
+        protected override RepositoryItem CreateProperties() => new RepositoryItemLookUpEditBase();
+        public new RepositoryItemLookUpEditBase Properties => (RepositoryItemLookUpEditBase)base.Properties;
+        protected override IList ItemSource => rows;
+        protected override object ValueOf(object row) => RepositoryItemLookUpEditBase.Field(row, Properties.ValueMember);
+        protected override ComboBoxStyle ComboStyle => ComboBoxStyle.DropDownList;
+        protected override void FillItems()
+        {
+            rows = Properties.Rows();
+            Combo.Items.Clear();
+            var dm = string.IsNullOrEmpty(Properties.DisplayMember) ? Properties.ValueMember : Properties.DisplayMember;
+            foreach (var r in rows) Combo.Items.Add(Convert.ToString(RepositoryItemLookUpEditBase.Field(r, dm)));
+        }
+        protected override void ShowValue() { int i = IndexOfValue(EditValue); if (Combo.SelectedIndex != i) Combo.SelectedIndex = i; }
+        public object GetSelectedDataRow() => Combo.SelectedIndex >= 0 && Combo.SelectedIndex < rows.Count ? rows[Combo.SelectedIndex] : null;
+        public object GetColumnValue(string fieldName) => RepositoryItemLookUpEditBase.Field(GetSelectedDataRow(), fieldName);
+        public int ItemIndex { get => SelectedIndex; set => SelectedIndex = value; }
+        public object GetDataSourceRowByKeyValue(object key) => Properties.GetDataSourceRowByKeyValue(key);
+    }
+
+    public class LookUpEdit : LookUpEditBase
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemLookUpEdit();
+        public new RepositoryItemLookUpEdit Properties => (RepositoryItemLookUpEdit)base.Properties;
+    }
+
+    public class GridLookUpEditBase : LookUpEditBase
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemGridLookUpEdit();
+        public new RepositoryItemGridLookUpEdit Properties => (RepositoryItemGridLookUpEdit)base.Properties;
+    }
+    public class GridLookUpEdit : GridLookUpEditBase { }
+
+    public class SearchLookUpEdit : GridLookUpEditBase
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemSearchLookUpEdit();
+        public new RepositoryItemSearchLookUpEdit Properties => (RepositoryItemSearchLookUpEdit)base.Properties;
+    }
+
+    public class CheckedComboBoxEdit : PopupBaseEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemCheckedComboBoxEdit();
+        public new RepositoryItemCheckedComboBoxEdit Properties => (RepositoryItemCheckedComboBoxEdit)base.Properties;
+        public CheckedComboBoxEdit() { if (Box != null) Box.ReadOnly = true; }
+        protected override Control CreatePopupControl()
+        {
+            var p = Properties;
+            var list = new CheckedListBox { CheckOnClick = true, IntegralHeight = false, Width = Math.Max(Width, 150), RightToLeft = RightToLeft };
+            bool all = p.SelectAllItemVisible && p.Items.Count > 0;
+            if (all) list.Items.Add(p.SelectAllItemCaption, p.Items.All(i => i.CheckState == CheckState.Checked));
+            foreach (var i in p.Items) list.Items.Add(i, i.CheckState == CheckState.Checked);
+            list.Height = Math.Min(list.Items.Count, Math.Max(p.DropDownRows, 7)) * list.ItemHeight + 8;
+            bool busy = false;
+            list.ItemCheck += (s, e) =>
+            {
+                if (busy) return; busy = true;
+                if (all && e.Index == 0) for (int k = 1; k < list.Items.Count; k++) list.SetItemChecked(k, e.NewValue == CheckState.Checked);
+                busy = false;
+            };
+            return list;
+        }
+        protected override object PopupValue(Control popup)
+        {
+            var list = (CheckedListBox)popup;
+            int off = list.Items.Count > Properties.Items.Count ? 1 : 0;
+            for (int k = 0; k < Properties.Items.Count; k++) Properties.Items[k].CheckState = list.GetItemCheckState(k + off);
+            return Properties.JoinChecked(false);
+        }
+        protected override void ShowValue()
+        {
+            var vals = Convert.ToString(EditValue).Split(Properties.SeparatorChar).Select(s => s.Trim()).Where(s => s != "").ToList();
+            foreach (var i in Properties.Items) i.CheckState = vals.Contains(Convert.ToString(i.Value)) ? CheckState.Checked : CheckState.Unchecked;
+            if (Box != null) Box.Text = Properties.JoinChecked(true);
+        }
+        public void SetEditValue(object value) => EditValue = value;
+        public void CheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Checked; RefreshChecked(); }
+        public void UnCheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Unchecked; RefreshChecked(); }
+        public void RefreshChecked() => EditValue = Properties.JoinChecked(false);
+        public object GetCheckedItems() => Properties.JoinChecked(false);
+        protected internal override void OnPropertiesChanged() { base.OnPropertiesChanged(); if (Box != null) Box.ReadOnly = true; }
+    }
+
+    public class PopupContainerEdit : PopupBaseEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemPopupContainerEdit();
+        public new RepositoryItemPopupContainerEdit Properties => (RepositoryItemPopupContainerEdit)base.Properties;
+        public event QueryResultValueEventHandler QueryResultValue;
+        public event QueryDisplayTextEventHandler QueryDisplayText;
+        Control oldParent;
+        protected override Control CreatePopupControl()
+        {
+            var c = Properties.PopupControl;
+            if (c == null) return null;
+            c.OwnerEdit = this; oldParent = c.Parent; c.Parent?.Controls.Remove(c); c.Visible = true;
+            return c;
+        }
+        protected override object PopupValue(Control popup)
+        {
+            var a = new QueryResultValueEventArgs { Value = EditValue };
+            QueryResultValue?.Invoke(this, a);
+            var v = Properties.RaiseQueryResultValue(this, a.Value);
+            popup.Visible = false;
+            if (oldParent != null && !oldParent.IsDisposed) BeginInvoke(new Action(() => { if (popup.Parent == null) oldParent.Controls.Add(popup); }));
+            return v;
+        }
+        protected override void ShowValue()
+        {
+            var t = Properties.GetDisplayText(EditValue);
+            var a = new QueryDisplayTextEventArgs(EditValue, t); QueryDisplayText?.Invoke(this, a);
+            if (Box != null) Box.Text = Properties.RaiseQueryDisplayText(this, EditValue, a.DisplayText);
+        }
+    }
+
+    public class DateEdit : PopupBaseEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemDateEdit();
+        public new RepositoryItemDateEdit Properties => (RepositoryItemDateEdit)base.Properties;
+        public DateTime DateTime { get => EditValue is DateTime d ? d : DateTime.MinValue; set => EditValue = value; }
+        protected override object ParseText(string text)
+        {
+            var f = Properties.EditFormat.FormatString;
+            if (text.Trim() == "") return null;
+            if (!string.IsNullOrEmpty(f) && DateTime.TryParseExact(text, f, CultureInfo.CurrentCulture, DateTimeStyles.None, out var d)) return d;
+            return DateTime.TryParse(text, out d) ? d : (object)text;
+        }
+        protected override Control CreatePopupControl() { var m = new MonthCalendar { MaxSelectionCount = 1 }; if (EditValue is DateTime d) m.SelectionStart = d; m.DateSelected += (s, e) => ClosePopup(); return m; }
+        protected override object PopupValue(Control popup) => ((MonthCalendar)popup).SelectionStart.Date;
+    }
+
+    public class CalcEdit : PopupBaseEdit
+    {
+        public CalcEdit() { Properties.Mask.MaskType = MaskType.Numeric; }
+        protected override RepositoryItem CreateProperties() => new RepositoryItemCalcEdit();
+        public new RepositoryItemCalcEdit Properties => (RepositoryItemCalcEdit)base.Properties;
+        public decimal Value { get => EditValue == null || EditValue is DBNull ? 0 : Convert.ToDecimal(EditValue); set => EditValue = value; }
+    }
+
+    public class SpinEdit : ButtonEdit
+    {
+        public SpinEdit() { Properties.Mask.MaskType = MaskType.Numeric; }
+        protected override RepositoryItem CreateProperties() => new RepositoryItemSpinEdit();
+        public new RepositoryItemSpinEdit Properties => (RepositoryItemSpinEdit)base.Properties;
+        public decimal Value { get => EditValue == null || EditValue is DBNull || !decimal.TryParse(Convert.ToString(EditValue), out var d) ? 0 : d; set => EditValue = value; }
+    }
+
+    public class MemoEdit : TextEdit
+    {
+        public MemoEdit() { Box.Multiline = true; Box.AcceptsReturn = true; Box.ScrollBars = ScrollBars.Vertical; }
+        protected override RepositoryItem CreateProperties() => new RepositoryItemMemoEdit();
+        public new RepositoryItemMemoEdit Properties => (RepositoryItemMemoEdit)base.Properties;
+        public string[] Lines { get => Box.Lines; set => Box.Lines = value; }
+    }
+
+    public class MemoExEdit : PopupBaseEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemMemoExEdit();
+        public new RepositoryItemMemoExEdit Properties => (RepositoryItemMemoExEdit)base.Properties;
+        protected override Control CreatePopupControl() => new TextBox { Multiline = true, ScrollBars = ScrollBars.Vertical, Size = new Size(Math.Max(Width, 200), 120), Text = Convert.ToString(EditValue), ReadOnly = Properties.ReadOnly };
+        protected override object PopupValue(Control popup) => popup.Text;
+    }
+
+    public class CheckEdit : BaseEdit
+    {
+        protected CheckBox Check => (CheckBox)Inner;
+        public CheckEdit()
+        {
+            Check.CheckStateChanged += (s, e) => { if (Showing) return; UserChanged(Properties.ValueOf(Check.CheckState)); OnCheckedChanged(); };
+            Check.AutoCheck = true;
+            EditValue = false;
+        }
+        protected override Control CreateInner() => new CheckBox { ThreeState = false };
+        protected override RepositoryItem CreateProperties() => new RepositoryItemCheckEdit();
+        public new RepositoryItemCheckEdit Properties => (RepositoryItemCheckEdit)base.Properties;
+        public event EventHandler CheckedChanged, CheckStateChanged;
+        protected virtual void OnCheckedChanged() { CheckedChanged?.Invoke(this, EventArgs.Empty); CheckStateChanged?.Invoke(this, EventArgs.Empty); Properties.RaiseCheckedChanged(this); }
+        public bool Checked { get => CheckState == CheckState.Checked; set => CheckState = value ? CheckState.Checked : CheckState.Unchecked; }
+        public CheckState CheckState { get => Properties.StateOf(EditValue); set => EditValue = Properties.ValueOf(value); }
+        protected override void ShowValue() { Check.CheckState = Properties.StateOf(EditValue); }
+        protected override void OnEditValueChanged() { base.OnEditValueChanged(); if (Showing || !Check.Focused) { } }
+        protected internal override void OnPropertiesChanged()
+        {
+            Check.Text = Properties.Caption; Check.ThreeState = Properties.AllowGrayed; Check.AutoCheck = !Properties.ReadOnly;
+            Check.Appearance = Properties.CheckStyle == CheckStyles.Radio ? Appearance.Normal : Appearance.Normal;
+            base.OnPropertiesChanged();
+        }
+        public override string Text { get => Properties.Caption; set => Properties.Caption = value; }
+        public void Toggle() => Checked = !Checked;
+    }
+
+    public class ToggleSwitch : CheckEdit
+    {
+        protected override RepositoryItem CreateProperties() => new RepositoryItemToggleSwitch();
+        public new RepositoryItemToggleSwitch Properties => (RepositoryItemToggleSwitch)base.Properties;
+        public bool IsOn { get => Checked; set => Checked = value; }
+        public event EventHandler Toggled;
+        protected override void OnCheckedChanged() { base.OnCheckedChanged(); Toggled?.Invoke(this, EventArgs.Empty); }
+        protected override void ShowValue() { base.ShowValue(); ShowCaption(); }
+        void ShowCaption() { if (Properties.ShowText) Check.Text = Checked ? Properties.OnText : Properties.OffText; }
+        protected internal override void OnPropertiesChanged() { base.OnPropertiesChanged(); ShowCaption(); }
+    }
+
+    public class RadioGroup : BaseEdit
+    {
+        readonly List<RadioButton> radios = new List<RadioButton>();
+        int selected = -1;
+        protected override Control CreateInner() => new Panel();
+        protected override RepositoryItem CreateProperties() => new RepositoryItemRadioGroup();
+        public new RepositoryItemRadioGroup Properties => (RepositoryItemRadioGroup)base.Properties;
+        public event EventHandler SelectedIndexChanged;
+        protected override void OnResize(EventArgs e) { base.OnResize(e); Arrange(); }
+        protected internal override void OnPropertiesChanged()
+        {
+            if (Inner == null) return;
+            foreach (var r in radios) { Inner.Controls.Remove(r); r.Dispose(); }
+            radios.Clear();
+            for (int i = 0; i < Properties.Items.Count; i++)
+            {
+                var it = Properties.Items[i]; int k = i;
+                var r = new RadioButton { Text = it.Description, Enabled = it.Enabled && !Properties.ReadOnly, AutoSize = false, Tag = it };
+                r.CheckedChanged += (s, e) => { if (r.Checked && !Showing) { selected = k; UserChanged(it.Value); RaiseSelected(); } };
+                Inner.Controls.Add(r); radios.Add(r);
+            }
+            Arrange();
+            base.OnPropertiesChanged();
+        }
+        void Arrange()
+        {
+            int n = radios.Count; if (n == 0) return;
+            int cols = Properties.Columns > 0 ? Properties.Columns : (Properties.ItemsLayout == RadioGroupItemsLayout.Flow ? n : n);
+            int rowsCount = (n + cols - 1) / cols;
+            int w = Math.Max(1, (Inner.ClientSize.Width - 4) / cols), h = Math.Max(18, (Inner.ClientSize.Height - 4) / rowsCount);
+            bool rtl = RightToLeft == RightToLeft.Yes;
+            for (int i = 0; i < n; i++)
+            {
+                int c = i % cols, row = i / cols;
+                int x = rtl ? Inner.ClientSize.Width - 2 - (c + 1) * w : 2 + c * w;
+                radios[i].SetBounds(x, 2 + row * h, w, Math.Min(h, 24));
+            }
+        }
+        void RaiseSelected() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); Properties.RaiseSelectedIndexChanged(this); }
+        protected override void ShowValue()
+        {
+            int i = Properties.Items.GetItemIndexByValue(EditValue);
+            int old = selected; selected = i;
+            for (int k = 0; k < radios.Count; k++) radios[k].Checked = k == i;
+            if (old != i) RaiseSelected();
+        }
+        public int SelectedIndex
+        {
+            get => selected;
+            set { if (value < 0 || value >= Properties.Items.Count) EditValue = null; else EditValue = Properties.Items[value].Value; if (selected != value && value >= 0) { selected = value; for (int k = 0; k < radios.Count; k++) radios[k].Checked = k == value; RaiseSelected(); } }
+        }
+    }
+
+    public class PictureEdit : BaseEdit
+    {
+        protected PictureBox Picture => (PictureBox)Inner;
+        protected override Control CreateInner() => new PictureBox { SizeMode = PictureBoxSizeMode.Zoom };
+        protected override RepositoryItem CreateProperties() => new RepositoryItemPictureEdit();
+        public new RepositoryItemPictureEdit Properties => (RepositoryItemPictureEdit)base.Properties;
+        public Image Image { get => Picture.Image; set => EditValue = value; }
+        protected override void ShowValue()
+        {
+            var v = EditValue;
+            if (v is Image img) Picture.Image = img;
+            else if (v is byte[] b && b.Length > 0) { try { Picture.Image = Image.FromStream(new System.IO.MemoryStream(b)); } catch (ArgumentException) { Picture.Image = null; } }
+            else Picture.Image = null;
+        }
+        protected internal override void OnPropertiesChanged()
+        {
+            var m = Properties.SizeMode;
+            Picture.SizeMode = m == PictureSizeMode.Clip ? PictureBoxSizeMode.Normal : m == PictureSizeMode.Stretch ? PictureBoxSizeMode.StretchImage : PictureBoxSizeMode.Zoom;
+            base.OnPropertiesChanged();
+        }
+        public void LoadImage() { using (var d = new OpenFileDialog()) if (d.ShowDialog() == DialogResult.OK) EditValue = System.IO.File.ReadAllBytes(d.FileName); }
+    }
+}
+
+namespace DevExpress.XtraEditors.DXErrorProvider
+{
+    public enum ErrorType { None, Default, Information, Warning, Critical, User1, User2, User3, User4, User5, User6, User7, User8, User9 }
+    public class DXErrorProvider : Component
+    {
+        readonly ErrorProvider provider = new ErrorProvider();
+        public DXErrorProvider() { }
+        public DXErrorProvider(IContainer c) { c?.Add(this); }
+        public ContainerControl ContainerControl { get => provider.ContainerControl; set => provider.ContainerControl = value; }
+        public void SetError(Control c, string text) => provider.SetError(c, text);
+        public void SetError(Control c, string text, ErrorType type) => provider.SetError(c, text);
+        public string GetError(Control c) => provider.GetError(c);
+        public void ClearErrors() => provider.Clear();
+        public bool HasErrors { get; private set; }
+    }
+}
+
+namespace DevExpress.XtraEditors.Filtering { }
+namespace DevExpress.XtraEditors.Drawing { }
+namespace DevExpress.XtraEditors.ViewInfo { }
+namespace DevExpress.XtraEditors.ButtonPanel
+{
+    public interface IBaseButton { }
+}
