@@ -1,2 +1,0 @@
-// Stand-in for Janus (see README): only the members the parts call.
-namespace JanusStub { internal static class Placeholder { } }

@@ -1,0 +1,112 @@
+// Stands in for the Stimulsoft report engine (Stimulsoft.Report.StiReport, Components.StiPage/StiText)
+// as 007_RP's cheque printing and cheque list call it. The template (cheque.mrt) is not here: a text the
+// code asks for by name is added to the first page below the previous one; Show draws the enabled texts
+// with their fonts, and the registered data as tables, in a preview window that can print them.
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Drawing;
+using System.Drawing.Printing;
+using System.Linq;
+using System.Windows.Forms;
+using Stimulsoft.Report.Components;
+
+namespace Stimulsoft.Report.Components
+{
+    public abstract class StiComponent
+    {
+        public string Name { get; set; }
+        public bool Enabled { get; set; } = true;
+    }
+
+    public class StiWatermark { public bool Enabled { get; set; } = true; }
+
+    public class StiPage : StiComponent
+    {
+        public StiWatermark Watermark { get; } = new StiWatermark();
+        public List<StiComponent> Components { get; } = new List<StiComponent>();
+    }
+
+    public class StiText : StiComponent
+    {
+        public string Text { get; private set; } = "";
+        public Font Font { get; set; } = new Font("Tahoma", 10);
+        public PointF Location { get; set; }
+        public void SetText(string text) => Text = text ?? "";
+    }
+}
+
+namespace Stimulsoft.Report
+{
+    public class StiReport
+    {
+        public List<StiPage> Pages { get; } = new List<StiPage> { new StiPage { Name = "Page1" } };
+        readonly List<KeyValuePair<string, object>> data = new List<KeyValuePair<string, object>>();
+        string file = "";
+
+        public void Load(string path) => file = path;
+        public void RegData(string name, object value) => data.Add(new KeyValuePair<string, object>(name, value));
+        public void Compile() { }
+
+        public StiComponent GetComponentByName(string name)
+        {
+            foreach (var p in Pages)
+            {
+                if (p.Name == name) return p;
+                var c = p.Components.FirstOrDefault(x => x.Name == name);
+                if (c != null) return c;
+            }
+            var page = Pages[0];
+            var last = page.Components.OfType<StiText>().LastOrDefault();
+            var text = new StiText { Name = name, Location = last == null ? new PointF(20, 20) : new PointF(20, last.Location.Y + last.Font.GetHeight() + 4) };
+            page.Components.Add(text);
+            return text;
+        }
+
+        void Draw(Graphics g, PointF origin, bool rows)
+        {
+            float y = origin.Y;
+            foreach (var t in Pages[0].Components.OfType<StiText>().Where(t => t.Enabled))
+            {
+                g.DrawString(t.Text, t.Font, Brushes.Black, origin.X + t.Location.X, origin.Y + t.Location.Y);
+                y = Math.Max(y, origin.Y + t.Location.Y + t.Font.GetHeight(g));
+            }
+            if (!rows) return;
+            using (var font = new Font("Tahoma", 9))
+                foreach (var d in data)
+                {
+                    var table = d.Value as DataTable ?? (d.Value as DataView)?.ToTable();
+                    if (table == null) continue;
+                    var lines = new[] { string.Join(" | ", table.Columns.Cast<DataColumn>().Select(c => c.ColumnName)) }
+                        .Concat(table.Rows.Cast<DataRow>().Select(r => string.Join(" | ", r.ItemArray)));
+                    foreach (var line in lines) { g.DrawString(line, font, Brushes.Black, origin.X, y); y += font.GetHeight(g); }
+                }
+        }
+
+        public void Print()
+        {
+            using (var doc = new PrintDocument { DocumentName = file })
+            {
+                doc.PrintPage += (s, e) => Draw(e.Graphics, e.MarginBounds.Location, true);
+                doc.Print();
+            }
+        }
+
+        public void Show()
+        {
+            var form = new Form { Text = file, Width = 900, Height = 600 };
+            var page = new Panel { Dock = DockStyle.Fill, BackColor = Color.White, AutoScroll = true };
+            page.Paint += (s, e) => Draw(e.Graphics, PointF.Empty, false);
+            foreach (var d in data)
+                page.Controls.Add(new DataGridView { Dock = DockStyle.Top, Height = 400, DataSource = d.Value, ReadOnly = true, AllowUserToAddRows = false });
+            var print = new Button { Text = "چاپ", Dock = DockStyle.Top };
+            print.Click += (s, e) => Print();
+            form.Controls.Add(page);
+            form.Controls.Add(print);
+            form.Show();
+        }
+
+        // The template designer is not here: the report is shown as it stands.
+        public void Design() => Show();
+    }
+}
