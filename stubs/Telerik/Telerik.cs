@@ -25,6 +25,16 @@ namespace Telerik.WinControls
         public bool FlipText { get; set; }
         public RadFitToSizeMode FitToSizeMode { get; set; }
         public ElementVisibility Visibility { get; set; }
+        public bool ClipDrawing { get; set; }
+        public Color BackColor { get; set; }
+        internal readonly List<RadElement> Children = new List<RadElement>();
+        internal RadElement With(RadElement child) { Children.Add(child); return this; }
+        // Children the designer code reaches: made on first use.
+        public RadElement GetChildAt(int index)
+        {
+            while (Children.Count <= index) Children.Add(new RadElement());
+            return Children[index];
+        }
     }
 
     public class RadItem : ToolStripMenuItem
@@ -33,10 +43,50 @@ namespace Telerik.WinControls
         public new Rectangle Bounds { get; set; }
     }
 
+    // What every control of the suite has: a theme name (held only).
+    public interface RadControl : ISupportInitialize
+    {
+        string ThemeName { get; set; }
+    }
+
     public static class ThemeResolutionService
     {
         public static string ApplicationThemeName { get; set; } = "";
     }
+}
+
+namespace Telerik.WinControls.Primitives
+{
+    public class FillPrimitive : RadElement
+    {
+        public Color BackColor2 { get; set; }
+        public Color BackColor3 { get; set; }
+        public Color BackColor4 { get; set; }
+    }
+}
+
+namespace Telerik.WinControls.Enumerations
+{
+    public enum BorderStyle { None, Rectangle, Single }
+}
+
+namespace Telerik.WinControls.OldShapeEditor
+{
+    public class CustomShape : Component { public Rectangle Dimension { get; set; } }
+}
+
+namespace Telerik.WinControls.Tests
+{
+    public class DonutShape : Component { }
+}
+
+// Namespaces the forms import without using anything from them.
+namespace Telerik.WinControls.Chart { internal static class Imported { } }
+namespace Telerik.WinControls.UI.Localization { internal static class Imported { } }
+
+namespace Telerik.WinControls.UI.Docking
+{
+    public enum DockWindowStyle { Normal, Document }
 }
 
 namespace Telerik.WinControls.Themes
@@ -70,14 +120,24 @@ namespace Telerik.WinControls.UI
     [Flags] public enum StripViewButtons { None = 0, Scroll = 1, Close = 2, ItemList = 4, Auto = 8, All = 15 }
     public enum SizingMode { None, RightBottom, UpDown, UpDownAndRightBottom }
 
-    public class RadButton : Button
+    public class RadButton : Button, RadControl
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public string ThemeName { get; set; }
         public RadElement RootElement { get; } = new RadElement();
+        public RadElement GetChildAt(int index) => RootElement.GetChildAt(index);
+        public ContentAlignment ImageAlignment { get => ImageAlign; set => ImageAlign = value; }
+        public ContentAlignment TextAlignment { get => TextAlign; set => TextAlign = value; }
+        public bool ShowToolTip { get; set; }
+        public bool ShowItemToolTips { get; set; }
+        public bool EnableAnalytics { get; set; }
     }
 
-    public class RadMenu : MenuStrip
+    public class RadMenu : MenuStrip, RadControl
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public string ThemeName { get; set; }
         public RadElement RootElement { get; } = new RadElement();
     }
@@ -85,48 +145,134 @@ namespace Telerik.WinControls.UI
     public class RadMenuItem : RadItem
     {
         public RadMenuItem() { }
-        public RadMenuItem(string text) : base() { Text = text; }
+        public RadMenuItem(string text) { Text = text; }
         public ToolStripItemCollection Items => DropDownItems;
     }
 
-    public class RadGroupBox : GroupBox
+    public class RadGroupBox : GroupBox, RadControl
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public string ThemeName { get; set; }
-        public RadElement RootElement { get; } = new RadElement();
+        public RadElement RootElement { get; } = new RadElement().With(new RadElement().With(new Primitives.FillPrimitive()));
+        public RadElement GetChildAt(int index) => RootElement.GetChildAt(index);
         public string HeaderText { get => Text; set => Text = value; }
         public RadGroupBoxStyle GroupBoxStyle { get; set; }
-        public HeaderAlignment HeaderAlignment { get; set; }
+        public GroupBoxAlignment HeaderAlignment { get; set; }
+        public GroupBoxAlignment HeaderTextAlignment { get; set; }
+        public ElementVisibility FooterVisibility { get; set; }
+        public string FooterText { get; set; }
+        public GroupBoxAlignment FooterTextAlignment { get; set; }
     }
 
-    public class RadPanel : Panel
+    // An alignment setting of a group box, given in any of the alignment enums the forms use (held only).
+    public struct GroupBoxAlignment
     {
-        public string ThemeName { get; set; }
-        public RadElement RootElement { get; } = new RadElement();
+        public object Value;
+        public static implicit operator GroupBoxAlignment(HeaderAlignment a) => new GroupBoxAlignment { Value = a };
+        public static implicit operator GroupBoxAlignment(GroupBoxHeaderAlignment a) => new GroupBoxAlignment { Value = a };
+        public static implicit operator GroupBoxAlignment(ContentAlignment a) => new GroupBoxAlignment { Value = a };
+        public static implicit operator GroupBoxAlignment(RadTextAlignment a) => new GroupBoxAlignment { Value = a };
     }
 
-    public class RadPageView : TabControl
+    public class RadPanel : Panel, RadControl
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public string ThemeName { get; set; }
         public RadElement RootElement { get; } = new RadElement();
+        public new Enumerations.BorderStyle BorderStyle { get; set; }
+    }
+
+    public class RadCollapsiblePanel : Panel, RadControl
+    {
+        public string ThemeName { get; set; }
+        public string HeaderText { get => Text; set => Text = value; }
+        public RadDirection ExpandDirection { get; set; }
+        public Rectangle OwnerBoundsCache { get; set; }
+        public RadVerticalAlignment VerticalHeaderAlignment { get; set; }
+        public void Expand() { Visible = true; PanelContainer.Visible = true; }
+        public Panel PanelContainer { get; }
+        public RadCollapsiblePanel() { PanelContainer = new Panel { Dock = DockStyle.Fill }; Controls.Add(PanelContainer); }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    public class RadPageViewStripElement : RadElement
+    {
+        public ContentAlignment Alignment { get; set; }
+        public StripViewItemAlignment ItemAlignment { get; set; }
+        public StripViewItemFitMode ItemFitMode { get; set; }
+        public PageViewItemSizeMode ItemSizeMode { get; set; }
+        public StripViewAlignment StripAlignment { get; set; }
+        public StripViewButtons StripButtons { get; set; }
+    }
+
+    public class RadPageView : TabControl, RadControl
+    {
+        public string ThemeName { get; set; }
+        public RadElement RootElement { get; } = new RadElement().With(new RadPageViewStripElement());
+        public RadElement GetChildAt(int index) => RootElement.GetChildAt(index);
         public RadPageViewPage SelectedPage { get => SelectedTab as RadPageViewPage; set => SelectedTab = value; }
         public RadPageViewPage DefaultPage { get; set; }
         public PageViewMode ViewMode { get; set; }
+        public PageViewItemSizeMode ItemSizeMode { get; set; }
+        public event EventHandler SelectedPageChanged { add => SelectedIndexChanged += value; remove => SelectedIndexChanged -= value; }
+        public void BeginInit() { }
+        public void EndInit() { }
     }
+
+    public enum PageViewItemType { Default, GroupHeaderItem }
 
     public class RadPageViewPage : TabPage
     {
-        public Size ItemSize { get; set; }
+        public Image Image { get; set; }
+        public SizeF ItemSize { get; set; }
     }
 
-    public class RadTextBox : TextBox
+    public class RadPageViewItemPage : RadPageViewPage
     {
+        public PageViewItemType ItemType { get; set; }
+    }
+
+    public class RadTextBox : TextBox, RadControl
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
         public string ThemeName { get; set; }
         public RadElement RootElement { get; } = new RadElement();
     }
 
-    public class RadAutoCompleteBox : TextBox
+    public class RadAutoCompleteBox : TextBox, RadControl
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public string ThemeName { get; set; }
         public RadElement RootElement { get; } = new RadElement();
+    }
+
+    public class RadCheckedListDataItem
+    {
+        public string Text { get; set; }
+        public object Value { get; set; }
+        public int RowIndex { get; internal set; }
+        public override string ToString() => Text;
+    }
+
+    // A list whose items can be checked, over its DataSource or the items added to it.
+    public class RadCheckedDropDownList : CheckedListBox, RadControl
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+        public string ThemeName { get; set; }
+        public RadElement RootElement { get; } = new RadElement();
+        public string NullText { get; set; }
+        public int DropDownHeight { get; set; }
+        public int DefaultItemsCountInDropDown { get; set; }
+        public RadCheckedDropDownList() { CheckOnClick = true; }
+        public new List<RadCheckedListDataItem> CheckedItems =>
+            CheckedIndices.Cast<int>().Select(i => Items[i] is RadCheckedListDataItem d ? Set(d, i)
+                : new RadCheckedListDataItem { Text = GetItemText(Items[i]), Value = FilterItemOnProperty(Items[i], ValueMember), RowIndex = i }).ToList();
+        static RadCheckedListDataItem Set(RadCheckedListDataItem d, int i) { d.RowIndex = i; return d; }
     }
 }
