@@ -26,6 +26,11 @@ namespace Telerik.WinControls
         public RadFitToSizeMode FitToSizeMode { get; set; }
         public ElementVisibility Visibility { get; set; }
         public bool ClipDrawing { get; set; }
+        public ClickMode ClickMode { get; set; }
+        public bool CanFocus { get; set; }
+        public RadAutoSizeMode AutoSizeMode { get; set; }
+        public bool ApplyShapeToControl { get; set; }
+        public ContentAlignment Alignment { get; set; }
         public Color BackColor { get; set; }
         internal readonly List<RadElement> Children = new List<RadElement>();
         internal RadElement With(RadElement child) { Children.Add(child); return this; }
@@ -243,12 +248,36 @@ namespace Telerik.WinControls.UI
         public RadElement RootElement { get; } = new RadElement();
     }
 
+    // A text box that suggests the display texts of its AutoCompleteDataSource while typing.
     public class RadAutoCompleteBox : TextBox, RadControl
     {
         public void BeginInit() { }
         public void EndInit() { }
         public string ThemeName { get; set; }
         public RadElement RootElement { get; } = new RadElement();
+        public string NullText { get; set; }
+        public bool AutoScroll { get; set; }
+        public char Delimiter { get; set; } = ';';
+        public bool IsReadOnly { get => ReadOnly; set => ReadOnly = value; }
+        public string AutoCompleteValueMember { get; set; } = "";
+        object source;
+        string display = "";
+        public object AutoCompleteDataSource { get => source; set { source = value; Fill(); } }
+        public string AutoCompleteDisplayMember { get => display; set { display = value; Fill(); } }
+
+        void Fill()
+        {
+            var texts = new AutoCompleteStringCollection();
+            if (source != null)
+                foreach (var item in ListBindingHelper.GetList(source) as System.Collections.IEnumerable ?? new object[0])
+                {
+                    var prop = display == "" ? null : TypeDescriptor.GetProperties(item)[display];
+                    texts.Add(Convert.ToString(prop != null ? prop.GetValue(item) : item));
+                }
+            AutoCompleteCustomSource = texts;
+            AutoCompleteSource = AutoCompleteSource.CustomSource;
+            AutoCompleteMode = AutoCompleteMode.SuggestAppend;
+        }
     }
 
     public class RadCheckedListDataItem
