@@ -187,8 +187,5 @@ namespace AxCrystal
     }
 }
 
-namespace AxInterop.Crystal
-{
-    // Name under which C# callers import the control.
-    public class AxCrystalReport : AxCrystal.AxCrystalReport { }
-}
+// Namespace a form imports without using anything from it.
+namespace AxInterop.Crystal { internal static class Imported { } }

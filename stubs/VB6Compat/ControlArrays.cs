@@ -7,13 +7,14 @@ using System.Windows.Forms;
 
 namespace Microsoft.VisualBasic.Compatibility.VB6
 {
-    public abstract class BaseControlArray : Component, ISupportInitialize
+    public abstract class BaseControlArray : Component, ISupportInitialize, System.Collections.IEnumerable
     {
         protected readonly SortedDictionary<short, Control> items = new SortedDictionary<short, Control>();
         protected BaseControlArray() { }
         protected BaseControlArray(IContainer container) { container?.Add(this); }
         public void BeginInit() { }
         public void EndInit() { }
+        public System.Collections.IEnumerator GetEnumerator() => items.Values.GetEnumerator();
         public short Count => (short)items.Count;
         public short LBound() => items.Count == 0 ? (short)0 : System.Linq.Enumerable.First(items.Keys);
         public short UBound() => items.Count == 0 ? (short)-1 : System.Linq.Enumerable.Last(items.Keys);
