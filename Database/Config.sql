@@ -1,0 +1,23 @@
+-- Config.mdb for this machine (made by start.sh with sqlite3 and read through ODBC): connection settings as key/value rows.
+CREATE TABLE ConnectionInfo (ConType TEXT PRIMARY KEY, ConValue TEXT);
+INSERT INTO ConnectionInfo VALUES ('servername', '127.0.0.1,14330');
+INSERT INTO ConnectionInfo VALUES ('databasename', 'misdb');
+INSERT INTO ConnectionInfo VALUES ('ODBC32DSN', 'JMODBC');
+INSERT INTO ConnectionInfo VALUES ('ReportDirPath', '');
+INSERT INTO ConnectionInfo VALUES ('remoteservername', '');
+INSERT INTO ConnectionInfo VALUES ('remotedatabasename', '');
+INSERT INTO ConnectionInfo VALUES ('SMCNT', '');
+INSERT INTO ConnectionInfo VALUES ('SysType', '1');
+INSERT INTO ConnectionInfo VALUES ('ProxyAddress', '');
+INSERT INTO ConnectionInfo VALUES ('ProxyPort', '');
+INSERT INTO ConnectionInfo VALUES ('ProxyUser', '');
+INSERT INTO ConnectionInfo VALUES ('ProxyPass', '');
+INSERT INTO ConnectionInfo VALUES ('InternetSpeed', '');
+INSERT INTO ConnectionInfo VALUES ('FtpType', '');
+INSERT INTO ConnectionInfo VALUES ('FtpAddress', '');
+INSERT INTO ConnectionInfo VALUES ('NewDownloadOcuured', '0');
+INSERT INTO ConnectionInfo VALUES ('ExtractFinished', '0');
+INSERT INTO ConnectionInfo VALUES ('FileCopyied', '1');
+INSERT INTO ConnectionInfo VALUES ('ApplicationFolder', '');
+INSERT INTO ConnectionInfo VALUES ('username', '');
+INSERT INTO ConnectionInfo VALUES ('canupdate', '0');

@@ -1,0 +1,34 @@
+' Start of the suite: login, the code's own DevTools.MakeConnection, then the MDI main window frmMain.
+Imports JMPUB
+Imports InvAcc
+
+Module Program
+    <STAThread>
+    Sub Main()
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+        ' The start runs as the inventory accounting system (InvAcc, mdlInvAcc.ThisSystem).
+        Pub1.SystemID = 3
+        Dim Login As New frmLogin
+        Do
+            If Login.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Pub1.objConnect.SetUserId = Trim(Login.txtUser.Text)
+            Pub1.objConnect.SetPass = Login.txtPass.Text
+            If DevTools.MakeConnection() = 1 Then Exit Do
+            DevTools.CloseConnection()
+        Loop
+        Login.Dispose()
+
+        Pub1.rsConfig = New DataView(SQLLib.SelectX("Select * From Z_Config"))
+        If Pub1.rsConfig.Count > 0 Then
+            Pub1.Buyer_Company = IIf(IsDBNull(Pub1.rsConfig(0)("CompanyName")), "", Pub1.rsConfig(0)("CompanyName"))
+            Pub1.objConnect.CompanyName = Pub1.Buyer_Company
+            Pub1.objConnect.Version = IIf(IsDBNull(Pub1.rsConfig(0)("Version")), 0, Pub1.rsConfig(0)("Version"))
+        End If
+        Pub1.objYear.FinancYearLoad("")
+        Pub1.curDateN = DateConvert.DtoN(Pub1.curDate)
+
+        Application.Run(New frmMain)
+        DevTools.CloseConnection()
+    End Sub
+End Module
