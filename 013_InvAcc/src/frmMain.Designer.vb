@@ -24,16 +24,12 @@ Partial Class frmMain
         '
         'C1Ribbon1
         '
-        Me.C1Ribbon1.Location = New System.Drawing.Point(0, 0)
         Me.C1Ribbon1.Name = "C1Ribbon1"
-        Me.C1Ribbon1.Size = New System.Drawing.Size(1024, 150)
         '
         'stbMain
         '
-        Me.stbMain.Location = New System.Drawing.Point(0, 677)
         Me.stbMain.Name = "stbMain"
         Me.stbMain.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.stbMain.Size = New System.Drawing.Size(1024, 23)
         '
         'Report1
         '

@@ -295,6 +295,7 @@ Public Class frmMain
 
     Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Dim Groups As New Dictionary(Of String, C1.Win.C1Ribbon.RibbonGroup)
+        C1Ribbon1.BeginInit()
         For Each S As String In SystemTabs.Split("|"c)
             Dim Tab As New C1.Win.C1Ribbon.RibbonTab, Grp As New C1.Win.C1Ribbon.RibbonGroup
             Tab.Text = S.Split(":"c)(1)
@@ -310,6 +311,7 @@ Public Class frmMain
             AddHandler Btn.Click, Sub() OpenScreen(F)
             Groups(F(0)).Items.Add(Btn)
         Next
+        C1Ribbon1.EndInit()
         DevTools.RearangeStatusRibbon()
         AddDashboard()
     End Sub
@@ -341,7 +343,7 @@ Public Class frmMain
                     If Not S.StartsWith("New(") Then Method = S
                 ElseIf S.Contains(".") Then
                     Dim N As String = S.Substring(0, S.IndexOf("="c))
-                    Dim O As Type = FindType(N.Substring(0, N.LastIndexOf("."c)), F(2))
+                    Dim O As Type = FindType(N.Substring(0, N.LastIndexOf("."c)), T, F(2))
                     SetMember(Nothing, O, N.Substring(N.LastIndexOf("."c) + 1), S.Substring(N.Length + 1))
                 Else
                     SetMember(Frm, T, S.Substring(0, S.IndexOf("="c)), S.Substring(S.IndexOf("="c) + 1))
@@ -406,9 +408,9 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Shared Function FindType(Name As String, Asm As String) As Type
+    Private Shared Function FindType(Name As String, Near As Type, Asm As String) As Type
         Dim T As Type = Type.GetType(Name & ", " & Asm)
-        If T Is Nothing Then T = Type.GetType(Asm & "." & Name & ", " & Asm)
+        If T Is Nothing Then T = Type.GetType(Near.Namespace & "." & Name & ", " & Asm)
         If T Is Nothing Then T = Type.GetType(Name & ", JMPUB")
         Return T
     End Function
