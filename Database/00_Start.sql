@@ -235,15 +235,15 @@ GO
 CREATE TABLE Z_Dashboards (
     ReportId int NOT NULL PRIMARY KEY,
     DashboardName nvarchar(200) NULL,
-    OrderNo int NULL,
     SysCode smallint NULL,
+    OrderNo int NULL,
     Query nvarchar(max) NULL,
     Dashboard nvarchar(max) NULL
 )
 GO
 -- @QueryOnly = 1 replaces only the stored query of a dashboard; otherwise the row is written whole.
 CREATE PROCEDURE dbo.Z_DashboardSave
-    @ReportId int, @Dashboard nvarchar(max), @DashboardName nvarchar(200), @OrderNo int, @SysCode smallint, @Query nvarchar(max), @QueryOnly bit
+    @ReportId int, @Dashboard nvarchar(max), @DashboardName nvarchar(200), @SysCode smallint, @OrderNo int, @Query nvarchar(max), @QueryOnly bit
 AS
 BEGIN
     IF @QueryOnly = 1
