@@ -1371,7 +1371,7 @@ Err_:
                 Return "Mali"
 
             Case 40
-                Return "Management"
+                Return "Managment"
 
             Case 12
                 Return "Personel"

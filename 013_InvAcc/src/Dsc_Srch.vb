@@ -63,7 +63,7 @@ Friend Module Dsc_Srch
             ' The ByRef detail codes receive whatever the dialog holds when it closes. Val of
             ' empty text gives 0.
             If Val(.DetailCode1.Text) > -1 Then pDetailCode1 = Val(.DetailCode1.Text)
-            If Val(.DetailCode1.Text) > -1 Then pDetailCode2 = Val(.DetailCode2.Text)
+            If Val(.DetailCode2.Text) > -1 Then pDetailCode2 = Val(.DetailCode2.Text)
         End With
         ' A nonzero base number means a selection came back. In that case OutBaseNo must have been
         ' passed, despite its Nothing default.
@@ -194,6 +194,29 @@ Friend Module Dsc_Srch
             ' OutCode2 is required here on both paths. A DBNull code is shown as empty text.
             OutCode2.Text = IIf(IsDBNull(fvpCode), "", fvpCode)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Code/description search: opens frmDescSearch for the search code and, when a row is picked,
+    ''' writes its code and description to the caller's boxes (a control's Text, or the value itself
+    ''' for a grid cell). Cancel leaves them as they were.
+    ''' </summary>
+    Public Sub DscSrch(ByVal Srch_Code As JMPUB.Pub1.enmSearchCode, _
+                       Optional ByRef OutCode As Object = Nothing, _
+                       Optional ByRef OutDesc As Object = Nothing, _
+                       Optional ByVal CallType As JMPUB.Pub1.CallTypeEnum = 0, _
+                       Optional ByVal Cond As String = "", _
+                       Optional ByVal SysCode As JMPUB.Pub1.enmSystemCode = 0, _
+                       Optional ByVal pLeft As Integer = 0, _
+                       Optional ByVal pTop As Integer = 0, _
+                       Optional ByVal LoadType As DevTools.DataLoadType = DevTools.DataLoadType.Common)
+        fvpCond = Cond
+        Dim fmySearch As New frmDescSearch
+        fmySearch.varCallType = CallType
+        fmySearch.outcall(CShort(Srch_Code), "")
+        If Trim(fvpCode) = "" OrElse Trim(fvpCode) = "0" Then Exit Sub
+        If TypeOf OutCode Is Control Then OutCode.Text = Trim(fvpCode) Else OutCode = Trim(fvpCode)
+        If TypeOf OutDesc Is Control Then OutDesc.Text = fvpDesc Else OutDesc = fvpDesc
     End Sub
 
     Private Function DataTableToStringArray(dt As DataTable, columnName As String) As String()

@@ -133,7 +133,7 @@ Partial Friend Class frmDataView
                     ' Only rows with a document number above zero open a form. Rows with zero or a
                     ' negative number do nothing.
                     If EqGrid.GetFocusedRowCellValue("TempDocNo") > 0 Then
-                        L_AssemblyName = My.Application.Info.AssemblyName.Trim + ".frmDocumentRecodring"
+                        L_AssemblyName = "RP.frmDocumentRecodring, RP"
                         L_MethodName = "outcallInvoke"
                         DevTools.InvokeStringMethod(L_AssemblyName, L_MethodName, New Object() {EqGrid.GetFocusedRowCellValue("FinancYear"), Convert.ToInt32(EqGrid.GetFocusedRowCellValue("TempDocNo")), Convert.ToInt32(-1), EqGrid.GetFocusedRowCellValue("ArticleDesc"), Me, Convert.ToDecimal(EqGrid.GetFocusedRowCellValue("idRow"))})
                     End If
@@ -141,19 +141,19 @@ Partial Friend Class frmDataView
                 ' form which kind of record it is.
                 Case 1 To 2
                     If EqGrid.GetFocusedRowCellValue("RDNo") > 0 Then
-                        L_AssemblyName = My.Application.Info.AssemblyName.Trim + ".frmGoodInOut"
+                        L_AssemblyName = "InvAcc.frmGoodInOut"
                         L_MethodName = "outcallInvoke"
                         DevTools.InvokeStringMethod(L_AssemblyName, L_MethodName, New Object() {CallTypeEnum.Exec, Convert.ToInt16(EqGrid.GetFocusedRowCellValue("RDType")), Convert.ToInt16(EqGrid.GetFocusedRowCellValue("BackFlag")), EqGrid.GetFocusedRowCellValue("FinancYear"), Convert.ToInt32(EqGrid.GetFocusedRowCellValue("RDNo")), Convert.ToInt16(EqGrid.GetFocusedRowCellValue("InvCode")), False, False, Me, Convert.ToDecimal(EqGrid.GetFocusedRowCellValue("ItemRow"))})
                     End If
                 Case 3
                     If EqGrid.GetFocusedRowCellValue("RDBaseNo") > 0 Then
-                        L_AssemblyName = My.Application.Info.AssemblyName.Trim + ".frmGRDB"
+                        L_AssemblyName = "InvAcc.frmGRDB"
                         L_MethodName = "outcallInvoke"
                         DevTools.InvokeStringMethod(L_AssemblyName, L_MethodName, New Object() {EqGrid.GetFocusedRowCellValue("FinancYear"), Convert.ToInt32(EqGrid.GetFocusedRowCellValue("RDBaseNo")), Convert.ToInt16(EqGrid.GetFocusedRowCellValue("TypeNo")), Me, Convert.ToDecimal(EqGrid.GetFocusedRowCellValue("ItemRow"))})
                     End If
                 Case 4
                     If EqGrid.GetFocusedRowCellValue("FactNo") > 0 Then
-                        L_AssemblyName = My.Application.Info.AssemblyName.Trim + ".frmFact"
+                        L_AssemblyName = "InvAcc.frmFact"
                         L_MethodName = "outcallInvoke"
                         DevTools.InvokeStringMethod(L_AssemblyName, L_MethodName, New Object() {EqGrid.GetFocusedRowCellValue("FinancYear"), Convert.ToInt32(EqGrid.GetFocusedRowCellValue("FactNo")), Convert.ToInt16(EqGrid.GetFocusedRowCellValue("TypeNo")), CallTypeEnum.Exec, Convert.ToInt16(2), Me, Convert.ToDecimal(EqGrid.GetFocusedRowCellValue("ItemRow"))})
                     End If
@@ -161,7 +161,7 @@ Partial Friend Class frmDataView
                 ' two kinds apart.
                 Case 5
                     If EqGrid.GetFocusedRowCellValue("FactNo") > 0 Then
-                        L_AssemblyName = My.Application.Info.AssemblyName.Trim + ".frmFact"
+                        L_AssemblyName = "InvAcc.frmFact"
                         L_MethodName = "outcallInvoke"
                         DevTools.InvokeStringMethod(L_AssemblyName, L_MethodName, New Object() {EqGrid.GetFocusedRowCellValue("FinancYear"), Convert.ToInt32(EqGrid.GetFocusedRowCellValue("FactNo")), Convert.ToInt16(EqGrid.GetFocusedRowCellValue("TypeNo")), CallTypeEnum.Exec, Convert.ToInt16(2), Me, Convert.ToDecimal(EqGrid.GetFocusedRowCellValue("ItemRow"))})
                     End If

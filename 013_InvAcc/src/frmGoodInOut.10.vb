@@ -263,7 +263,7 @@ OnError:
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub txtDesc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDesc.TextChanged
+    Private Sub txtDesc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDesc.TextChanged, mseStrDate.TextChanged
         ChangeFlag = True
     End Sub
     Private Sub txtDetailCode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDetailCode.TextChanged

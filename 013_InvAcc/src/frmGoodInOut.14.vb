@@ -7,10 +7,6 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmGoodInOut
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Shared Function SqlNumber(ByVal Text As String) As String
-        Return Decimal.Parse(Trim(Text), System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.InvariantCulture).ToString(System.Globalization.CultureInfo.InvariantCulture)
-    End Function
-
     Private Sub BuildGoodSubsCode()
         Dim Myrs As DataTable
         Dim Com As String

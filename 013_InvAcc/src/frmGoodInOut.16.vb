@@ -245,7 +245,7 @@ ErrHand:
                                        eventArgs.KeyCode = Keys.F3)) Then
             ' The dropdown form class is resolved through the system assembly name. Only F2 loads
             ' zones through outcall. F1 and F3 open the tree without that call.
-            Lcndropdown.DropDownFormClassName = SysAssemblyDetect(objConnect.SystemCode) & ".frmLocationTree"
+            Lcndropdown.DropDownFormClassName = "InvAcc.frmLocationTree, InvAcc"
             With CType(Lcndropdown.DropDownForm, frmLocationTree)
                 .SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
                 If eventArgs.KeyCode = Keys.F2 Then

@@ -8,7 +8,7 @@ Imports System.Resources
 Partial Public Class frmGoodInOut
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Public adcRDNo As BindingSource = New BindingSource
+    Public WithEvents adcRDNo As BindingSource = New BindingSource
     Public Invs As New DataTable
     ''' <summary>
     ''' Upper bound 30 gives 31 entries, indices 0 through 30, all False at start; an index above 30

@@ -350,7 +350,7 @@ Partial Public Class frmGoodInOut
         BaseYear.SelectAll()
     End Sub
 
-    Private Sub cmbRDType_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbRDType.TextChanged
+    Private Sub cmbRDType_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbRDType.TextChanged, dcmTypeNo.TextChanged
         ' Typing a new document type turns activefilter off; this is skipped during
         ' initialization.
         If Not IsInitializing Then activefilter = False

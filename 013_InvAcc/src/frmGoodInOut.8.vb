@@ -14,7 +14,7 @@ Partial Public Class frmGoodInOut
     ''' PCall 0 steps back one row and any other value jumps to the last row. The voucher is
     ''' reloaded only if the position ends on the last row.
     ''' </summary>
-    Private Sub ssCommand1_Clickb(Optional ByRef PCall As Short = 0)
+    Private Sub SSCommand1_Click(Optional ByRef PCall As Short = 0)
         With adcRDNo
             If PCall = 0 Then
                 .MovePrevious()

@@ -129,11 +129,6 @@ Partial Public Class frmGoodInOut
     ''' overflow.
     ''' </summary>
     Private OldRDNo As Integer
-    ''' <summary>
-    ''' A class-level Dim is Private. Because the field is WithEvents, assigning a new BindingSource
-    ''' moves any Handles adcRDNo handlers to the new object.
-    ''' </summary>
-    Dim WithEvents adcRDNo As BindingSource
 
     Private idEstDoc As Integer
     Private UserAcR As JMPUB.Pub1.typAccess
@@ -183,4 +178,67 @@ Partial Public Class frmGoodInOut
     ''' A class-level Dim, so this field is Private.
     ''' </summary>
     Dim edit As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+
+    Private WriteOnly Property state() As JMPUB.Pub1.enmScreenState
+        Set(ByVal value As JMPUB.Pub1.enmScreenState)
+            set_state(value)
+        End Set
+    End Property
+
+    Private Sub dcmTypeNo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles dcmTypeNo.SelectionChangeCommitted
+        If dcmTypeNo.SelectedIndex = -1 Then Exit Sub
+        txtTypeNo.Text = dcmTypeNo.SelectedValue
+        DcmTypeNoValid(CShort(dcmTypeNo.SelectedValue))
+        oldTypeNo = CShort(dcmTypeNo.SelectedValue)
+    End Sub
+
+    Private Sub cmdSaveAs_Click()
+        Dim f As Form = Activator.CreateInstance(Type.GetType("Inv.frmGoodInOutSaveAs, Inv", True))
+        f.GetType().GetField("frmParent").SetValue(f, Me)
+        f.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>Enter loads the voucher RDType + FinancYear + RDNo + InvCode: header boxes, then the rows.</summary>
+    Private Sub mseRDNo_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles mseRDNo.KeyDown
+        If eventArgs.KeyCode <> Keys.Enter Or Trim(mseRDNo.Text) = "" Or dcmInvCode.SelectedIndex = -1 Then Exit Sub
+        Dim rs As DataTable = JMPUB.SQLLib.UseX("GoodRecDlvH", "RDType = " & varRdType & " And FinancYear = '" & Replace(Trim(mseFinancYear.Text), "'", "''") & "' And RDNo = " & SqlNumber(mseRDNo.Text) & " And InvCode = " & dcmInvCode.SelectedValue)
+        If rs.Rows.Count = 0 Then
+            JMPUB.Message.Msg("سندي با اين شماره موجود نيست", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        With rs.Rows(0)
+            idRD = .Item("idRD")
+            txtInvCode.Text = dcmInvCode.SelectedValue
+            dcmTypeNo.SelectedValue = .Item("TypeNo")
+            txtTypeNo.Text = .Item("TypeNo")
+            DcmTypeNoValid(CShort(.Item("TypeNo")))
+            oldTypeNo = .Item("TypeNo")
+            mseStrDate.Text = JMPUB.Tools.NullCheck(.Item("StrDate"), "")
+            txtDesc.Text = JMPUB.Tools.NullCheck(.Item("Description"), "")
+            txtSerialNo.Text = Trim(JMPUB.Tools.NullCheck(.Item("SerialNo"), ""))
+            txtRecDeliver.Text = JMPUB.Tools.NullCheck(.Item("RecDeliver"), "")
+            txtDetailCode.Text = JMPUB.Tools.NullCheck(.Item("DetailCode"), "")
+            JMPUB.Tools.RetDetailAcc(txtDetailCode.Text, txtDetailDesc.Text)
+            txtPrjDetailCode.Text = JMPUB.Tools.NullCheck(.Item("PrjDetCode"), "")
+            JMPUB.Tools.RetDetailAcc(txtPrjDetailCode.Text, txtPrjDetailDesc.Text)
+            Driver = JMPUB.Tools.NullCheck(.Item("Driver"), "") : Machine = JMPUB.Tools.NullCheck(.Item("Machine"), "")
+            Plak = JMPUB.Tools.NullCheck(.Item("Plak"), "") : BarNo = JMPUB.Tools.NullCheck(.Item("BarNo"), "")
+            Distance = JMPUB.Tools.NullCheck(.Item("Distance"), 0) : Cost = JMPUB.Tools.NullCheck(.Item("Cost"), 0)
+            If TypeGroupsFlag AndAlso Not IsDBNull(.Item("TGCode")) Then cmbTypeGroups.SelectedValue = .Item("TGCode") : txtTypeGroups.Text = .Item("TGCode")
+            If dcmSubType.Visible AndAlso Not IsDBNull(.Item("SubRDTypeNo")) Then dcmSubType.SelectedValue = .Item("SubRDTypeNo")
+        End With
+        rs = JMPUB.SQLLib.SelectX("SELECT TOP 1 AutoDocNo FROM GoodRecDlvV WHERE idRD = " & idRD)
+        tempDocNo.Text = IIf(rs.Rows.Count = 0, "", JMPUB.Tools.NullCheck(rs.Rows(0)(0), ""))
+        rs = JMPUB.SQLLib.SelectX("SELECT TOP 1 BaseInv, BaseYear, BaseNo FROM GoodRecDlv WHERE idRD = " & idRD)
+        If rs.Rows.Count > 0 Then
+            BaseInv.Text = JMPUB.Tools.NullCheck(rs.Rows(0)("BaseInv"), "")
+            BaseYear.Text = JMPUB.Tools.NullCheck(rs.Rows(0)("BaseYear"), "")
+            RDBaseNo.Text = JMPUB.Tools.NullCheck(rs.Rows(0)("BaseNo"), "")
+        End If
+        rs.Dispose()
+        vsfGoodList.Rows = 1
+        GetDataItems(3)
+        ChangeFlag = False
+        set_state(JMPUB.Pub1.enmScreenState.ssfterSave)
+    End Sub
 End Class

@@ -280,12 +280,12 @@ Friend Class frmLcnAllocate
 
     Private Sub frmLcnAllocate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        fromLcn.DropDownFormClassName = DevTools.SysAssemblyDetect(Pub1.objConnect.SystemCode) & ".frmLocationTree"
+        fromLcn.DropDownFormClassName = "InvAcc.frmLocationTree, InvAcc"
         Dim frm As frmLocationTree = CType(fromLcn.DropDownForm, frmLocationTree)
         frm.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         frm.outcall(DevTools.LcnType.LcnZone, 0, True, Nothing, InvCode, "%", 0, -1, -1)
 
-        ToLcn.DropDownFormClassName = DevTools.SysAssemblyDetect(Pub1.objConnect.SystemCode) & ".frmLocationTree"
+        ToLcn.DropDownFormClassName = "InvAcc.frmLocationTree, InvAcc"
         frm = CType(ToLcn.DropDownForm, frmLocationTree)
         frm.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         frm.outcall(DevTools.LcnType.LcnZone, 0, True, Nothing, InvCode, "%", 0, -1, -1)
