@@ -273,7 +273,7 @@ Err_:
     End Sub
 
     Public Sub QueryErrors(Optional ByRef NoWait As Boolean = False)
-        Dim ToForm As New Errdlg
+        Dim ToForm As Errdlg = Errdlg
         If NoWait Then
             PopAllErrors(UpTo:=10000)
         Else

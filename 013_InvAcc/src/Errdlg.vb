@@ -1,5 +1,5 @@
 Imports System.Windows.Forms
-Imports TALRANEX
+Imports JMPUB
 Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6.Support
 

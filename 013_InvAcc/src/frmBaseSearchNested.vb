@@ -1,11 +1,11 @@
 Option Strict Off
 Option Explicit On
 Imports C1.Win.C1FlexGrid.Classic
-Imports TALRANEX
-Imports TALRANEX.DateConvert
-Imports TALRANEX.Message
-Imports TALRANEX.Pub1
-Imports TALRANEX.Tools
+Imports JMPUB
+Imports JMPUB.DateConvert
+Imports JMPUB.Message
+Imports JMPUB.Pub1
+Imports JMPUB.Tools
 Partial Friend Class frmBaseSearchNested
     Inherits DevExpress.XtraEditors.XtraForm
 

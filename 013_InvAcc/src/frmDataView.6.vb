@@ -1,5 +1,5 @@
-Imports TALRANEX.SQLLib
-Imports TALRANEX.DateConvert
+Imports JMPUB.SQLLib
+Imports JMPUB.DateConvert
 Imports DevExpress.XtraEditors
 Imports System.Data.SqlClient
 Imports C1.Win.C1FlexGrid

@@ -31,7 +31,7 @@ Friend Class frmGoodInOutFilter
                 .DetailFilter = "  GoodRecDlvH.UserCode = " & cmbUser.SelectedValue
             End If
             If chkDate.CheckState = System.Windows.Forms.CheckState.Checked Then
-                .DetailFilter = .DetailFilter & " AND GoodRecDlvH.RDDate Between  " & TALRANEX.DateConvert.DtoN(msbFDate.Text) & " AND " & TALRANEX.DateConvert.DtoN(msbEDate.Text)
+                .DetailFilter = .DetailFilter & " AND GoodRecDlvH.RDDate Between  " & JMPUB.DateConvert.DtoN(msbFDate.Text) & " AND " & JMPUB.DateConvert.DtoN(msbEDate.Text)
             End If
             If chkBaseNo.CheckState = System.Windows.Forms.CheckState.Checked Then
                 ' Val gives 0 for empty or non-numeric text, and Str puts a space before

@@ -1,5 +1,5 @@
 Imports System.Data.SqlClient
-Imports TALRANEX
+Imports JMPUB
 
 Friend Class frmGoodStock
 	Inherits DevExpress.XtraEditors.XtraForm

@@ -167,7 +167,7 @@ Friend Class frmReportGenerator
         ' A new frmMain is created only to read the ribbon's bottom edge, and the form is placed
         ' at that height.
         Dim F As New frmMain
-        Me.Top = F.C1Ribbon1.Bottom
+        Me.Top = F.C1Ribbon1.Bottom : F.Dispose()
 
         ' In dialog mode ShowDialog returns only after the form is closed, so the steps from bool1
         ' = True onward run after closing. In the other modes they run while the form is still

@@ -530,6 +530,12 @@ L0:
         End If
     End Sub
 
+    Private Sub RTG_pop_Modify_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTG_pop_Modify.Click
+        mjlReports.RTG_pop_Modify()
+        Dim t As DataTable = UseX("z_reportgroup", "groupid = " & Val(Mid(CurNode.Name, 2)))
+        If t.Rows.Count > 0 Then CurNode.Text = t.Rows(0)("name")
+    End Sub
+
     Private Sub sortGroup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles sortGroup.Click
 
         Dim frmsort As frmSortGroup

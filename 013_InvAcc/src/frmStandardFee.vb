@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-Imports TALRANEX
+Imports JMPUB
 ''' <summary>
 ''' Form for a product's standard cost in one financial year. The total is always the sum of the
 ''' material, overhead and wage shares, and Save is enabled only when a share differs from the
@@ -9,7 +9,7 @@ Imports TALRANEX
 Friend Class frmStandardFee
     Inherits DevExpress.XtraEditors.XtraForm
     Dim pf As frmUpdateStandardFee
-    Dim UserAcR As TALRANEX.Pub1.typAccess
+    Dim UserAcR As JMPUB.Pub1.typAccess
     Dim matAutoUpdate As Boolean
     Dim Good As DataTable, tmpValue As Double
     ''' <summary>

@@ -1,4 +1,4 @@
-Imports TALRANEX
+Imports JMPUB
 
 Module mdlInvAcc
     ''' <summary>

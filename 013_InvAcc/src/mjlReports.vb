@@ -34,7 +34,7 @@ Module mjlReports
         ' Errors are swallowed here. If the id is not numeric, the dialog still opens with the
         ' default GroupId.
         On Error Resume Next
-        Dim addgroup As New frmReplaceName
+        Dim addgroup As New frmrenameG
         Dim af As frmReports = System.Windows.Forms.Application.OpenForms.Item("frmReports")
         addgroup.GroupId = CInt(Mid(af.CurNode.Name, 2))
         addgroup.ShowDialog()
