@@ -2,6 +2,8 @@ Imports JMPUB
 Friend Class frmChangeCurDate
     Inherits DevExpress.XtraEditors.XtraForm
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
+        Pub1.curDate = StrDate.Text
+        DevTools.RearangeStatusRibbon("")
         Me.Close()
         Me.Dispose()
     End Sub

@@ -1,0 +1,312 @@
+-- InvAcc (013): stored reports (report tree, parameter screen, report design), code search, date functions.
+-- Grids filled from a view (ReportFGOLE/ReportFGTable) take its columns in order from grid column 1, so the
+-- column order of Z_vwReportField, Z_vwReportDesign, Z_spReportFieldRet and the sort views is the order the forms index.
+CREATE TABLE Z_Report (
+    reportId int NOT NULL PRIMARY KEY,
+    reportName nvarchar(200) NOT NULL,
+    fileName nvarchar(200) NULL,
+    path nvarchar(200) NULL,
+    viewName nvarchar(400) NOT NULL,
+    viewAlias nvarchar(100) NULL,
+    condition nvarchar(1000) NULL,
+    indivFlag smallint NOT NULL DEFAULT 0,
+    viewClass smallint NOT NULL DEFAULT 1,
+    Status smallint NOT NULL DEFAULT 0,
+    suppDetail bit NOT NULL DEFAULT 0,
+    Description nvarchar(1000) NULL,
+    SpecialViewForm nvarchar(50) NULL
+)
+GO
+CREATE TABLE Z_ReportGroup (
+    groupId int NOT NULL PRIMARY KEY,
+    parentId int NULL,
+    name nvarchar(200) NOT NULL,
+    systemId smallint NOT NULL,
+    GroupOrder int NULL
+)
+GO
+CREATE TABLE Z_ReportInGroup (
+    groupId int NOT NULL,
+    reportId int NOT NULL,
+    ReportOrder int NULL,
+    PRIMARY KEY (groupId, reportId)
+)
+GO
+CREATE TABLE Z_ReportSys (
+    reportId int NOT NULL,
+    systemId smallint NOT NULL,
+    PRIMARY KEY (reportId, systemId)
+)
+GO
+CREATE TABLE Z_ReportDataType (
+    typeId smallint NOT NULL PRIMARY KEY,
+    Description nvarchar(50) NOT NULL
+)
+GO
+-- One row per operator and data type; operatorSql is the SQL comparison, valueCount the values it takes.
+CREATE TABLE Z_ReportOperator (
+    operatorID smallint NOT NULL,
+    typeID smallint NOT NULL,
+    operatorDesc nvarchar(50) NOT NULL,
+    operatorSql nvarchar(20) NOT NULL,
+    valueCount smallint NOT NULL DEFAULT 1,
+    PRIMARY KEY (operatorID, typeID)
+)
+GO
+CREATE TABLE Z_ReportDefault (
+    typeID smallint NOT NULL,
+    DefName nvarchar(100) NOT NULL,
+    sqlValue nvarchar(400) NOT NULL
+)
+GO
+-- Dictionary of field captions shared by all reports.
+CREATE TABLE Z_ReportFieldName (
+    fieldName nvarchar(100) NOT NULL PRIMARY KEY,
+    persianName nvarchar(200) NULL,
+    typeId smallint NULL,
+    translated bit NOT NULL DEFAULT 0
+)
+GO
+-- fieldClass 2 marks a parameter of a function or procedure report, 1 a filter column of a view report.
+CREATE TABLE Z_ReportField (
+    id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    reportId int NOT NULL,
+    sequence smallint NOT NULL DEFAULT 999,
+    fieldName nvarchar(100) NOT NULL,
+    persianName nvarchar(200) NULL,
+    typeId smallint NOT NULL DEFAULT 1,
+    comboSql nvarchar(1000) NULL,
+    defaultValue nvarchar(200) NULL,
+    orderNo smallint NULL,
+    orderType smallint NOT NULL DEFAULT 0,
+    fieldClass smallint NOT NULL DEFAULT 1,
+    defaultOperatorId smallint NULL,
+    preconditionFlag bit NOT NULL DEFAULT 0,
+    DynamicName nvarchar(200) NULL,
+    searchFieldType smallint NULL,
+    FixeDefault bit NOT NULL DEFAULT 0
+)
+GO
+-- Search codes of frmDescSearch and srchDescPublic: viewSql returns SCode and SName, groupsql (optional) the group list.
+CREATE TABLE Z_reportFieldSearch (
+    fieldType smallint NOT NULL PRIMARY KEY,
+    fieldDesc nvarchar(100) NOT NULL,
+    viewSql nvarchar(1000) NULL,
+    groupsql nvarchar(1000) NULL
+)
+GO
+CREATE TABLE z_operation (
+    reportId int NOT NULL PRIMARY KEY,
+    OpCode int NOT NULL
+)
+GO
+CREATE TABLE z_reportolap (
+    FID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    reportId int NOT NULL,
+    UserCode int NOT NULL,
+    SavedTime nvarchar(30) NULL,
+    Saveddate nvarchar(10) NULL,
+    Data nvarchar(max) NULL
+)
+GO
+-- Parameter grid of frmReportGenerator: 1 row no., 2 caption, 3 operator, 4-5 values, 6-7 sort, 9 field id,
+-- 11 second value, 12 operator id, 13 parameter value, 14 condition text, 17 search code.
+CREATE VIEW Z_vwReportField
+AS
+SELECT F.sequence AS RowNo, ISNULL(F.persianName, F.fieldName) AS persianName, O.operatorDesc,
+       F.defaultValue AS Value1, CAST(NULL AS nvarchar(200)) AS Value2,
+       CASE F.orderType WHEN 1 THEN N'صعودی' WHEN 2 THEN N'نزولی' ELSE N'' END AS orderTypeDesc, F.orderNo,
+       T.Description AS typeDesc, F.id, F.typeId, CAST(NULL AS nvarchar(200)) AS Value2Ret, F.defaultOperatorId AS operatorId,
+       CAST(NULL AS nvarchar(200)) AS ParamValue, CAST(NULL AS nvarchar(400)) AS condText, F.fieldClass, F.sequence,
+       F.searchFieldType, F.comboSql, F.DynamicName, F.reportId, F.fieldName, F.defaultValue, F.orderType,
+       F.preconditionFlag, F.FixeDefault
+FROM Z_ReportField F
+LEFT JOIN Z_ReportOperator O ON O.operatorID = F.defaultOperatorId AND O.typeID = F.typeId
+LEFT JOIN Z_ReportDataType T ON T.typeId = F.typeId
+GO
+-- Field grid of frmReportDesign (clFilter 1 .. clSearchCode 19), then the report's own columns.
+CREATE VIEW Z_vwReportDesign
+AS
+SELECT CAST(CASE WHEN F.id IS NULL THEN 0 ELSE 1 END AS bit) AS Filter, F.fieldName, F.persianName, T.Description AS TypeDsc,
+       F.sequence, F.comboSql, CASE F.orderType WHEN 1 THEN N'صعودی' WHEN 2 THEN N'نزولی' ELSE N'' END AS OrderTypeDsc, F.orderNo,
+       O.operatorDesc AS DefaultOperatorDsc, F.defaultValue, F.preconditionFlag, F.defaultOperatorId, F.fieldClass, F.typeId,
+       F.orderType AS numOrderType, ISNULL(N.translated, 0) AS translated, CAST(0 AS smallint) AS perNameChange, F.DynamicName,
+       F.searchFieldType, R.reportId AS ReportID, R.reportName, R.Status, R.path AS Path, R.fileName AS FileName, R.viewClass,
+       R.suppDetail, R.condition, R.SpecialViewForm, R.viewName, R.viewAlias,
+       CAST(SUBSTRING(CAST(R.reportId AS varchar(10)), 2, 2) AS int) AS syscode, R.indivFlag, R.Description AS RepDesc, G.groupId AS GroupId
+FROM Z_Report R
+LEFT JOIN Z_ReportField F ON F.reportId = R.reportId
+LEFT JOIN Z_ReportOperator O ON O.operatorID = F.defaultOperatorId AND O.typeID = F.typeId
+LEFT JOIN Z_ReportDataType T ON T.typeId = F.typeId
+LEFT JOIN Z_ReportFieldName N ON N.fieldName = F.fieldName
+LEFT JOIN Z_ReportInGroup G ON G.reportId = R.reportId
+GO
+-- frmSortGroup: top groups; frmSortGroupChild: the subgroups of a group; frmSortGroupChild2: the reports of a group.
+CREATE VIEW z_vwReportInGroupSort
+AS
+SELECT groupId, name, GroupOrder, systemId FROM Z_ReportGroup WHERE parentId IS NULL
+GO
+CREATE VIEW z_vwReportInGroupSortChild
+AS
+SELECT groupId, name, GroupOrder, systemId, parentId FROM Z_ReportGroup WHERE parentId IS NOT NULL
+GO
+CREATE VIEW Z_vuReportInGroup
+AS
+SELECT G.groupId AS GroupId, RG.name AS GroupName, G.reportId, R.reportName, G.ReportOrder
+FROM Z_ReportInGroup G
+JOIN Z_Report R ON R.reportId = G.reportId
+JOIN Z_ReportGroup RG ON RG.groupId = G.groupId
+GO
+-- The columns (or the parameters) of a view, function or procedure, as rows of the design grid: fields the
+-- report already has keep their settings, the others take the dictionary caption and type.
+CREATE PROCEDURE dbo.Z_spReportFieldRet
+    @ViewName nvarchar(400), @ReportId int
+AS
+BEGIN
+    SELECT CAST(CASE WHEN F.id IS NULL THEN 0 ELSE 1 END AS bit) AS Filter, C.fieldName,
+           ISNULL(F.persianName, N.persianName) AS persianName, T.Description AS TypeDsc, ISNULL(F.sequence, C.Ord) AS sequence,
+           F.comboSql, CASE F.orderType WHEN 1 THEN N'صعودی' WHEN 2 THEN N'نزولی' ELSE N'' END AS OrderTypeDsc, F.orderNo,
+           O.operatorDesc AS DefaultOperatorDsc, F.defaultValue, ISNULL(F.preconditionFlag, 0) AS preconditionFlag,
+           F.defaultOperatorId, ISNULL(F.fieldClass, C.FieldClass) AS fieldClass, ISNULL(F.typeId, N.typeId) AS typeId,
+           ISNULL(F.orderType, 0) AS numOrderType, ISNULL(N.translated, 0) AS translated, CAST(0 AS smallint) AS perNameChange,
+           F.DynamicName, F.searchFieldType
+    FROM (SELECT COLUMN_NAME AS fieldName, ORDINAL_POSITION AS Ord, 1 AS FieldClass FROM INFORMATION_SCHEMA.COLUMNS
+          WHERE TABLE_NAME = REPLACE(@ViewName, 'dbo.', '')
+          UNION ALL
+          SELECT PARAMETER_NAME, ORDINAL_POSITION, 2 FROM INFORMATION_SCHEMA.PARAMETERS
+          WHERE SPECIFIC_NAME = REPLACE(@ViewName, 'dbo.', '') AND PARAMETER_NAME <> '') C
+    LEFT JOIN Z_ReportField F ON F.reportId = @ReportId AND F.fieldName = C.fieldName
+    LEFT JOIN Z_ReportFieldName N ON N.fieldName = REPLACE(C.fieldName, '@', '')
+    LEFT JOIN Z_ReportDataType T ON T.typeId = ISNULL(F.typeId, N.typeId)
+    LEFT JOIN Z_ReportOperator O ON O.operatorID = F.defaultOperatorId AND O.typeID = F.typeId
+    ORDER BY C.FieldClass DESC, C.Ord
+END
+GO
+-- Persian dates: day 1 is 1350/01/01 (1971-03-21); frmDateConvertor counts 2002/08/25 as day 11481.
+-- A year is leap when (25 * year + 11) % 33 < 8; months 1-6 have 31 days, 7-11 30, 12 29 or 30.
+CREATE FUNCTION dbo.DtoN (@D nvarchar(10))
+RETURNS int
+AS
+BEGIN
+    DECLARE @y int, @m int, @dd int, @n int, @i int
+    IF @D IS NULL OR LEN(@D) < 10 RETURN NULL
+    SET @y = CAST(SUBSTRING(@D, 1, 4) AS int)
+    SET @m = CAST(SUBSTRING(@D, 6, 2) AS int)
+    SET @dd = CAST(SUBSTRING(@D, 9, 2) AS int)
+    SET @n = 0
+    SET @i = 1350
+    WHILE @i < @y
+    BEGIN
+        SET @n = @n + CASE WHEN (25 * @i + 11) % 33 < 8 THEN 366 ELSE 365 END
+        SET @i = @i + 1
+    END
+    RETURN @n + CASE WHEN @m <= 7 THEN (@m - 1) * 31 ELSE 186 + (@m - 7) * 30 END + @dd
+END
+GO
+CREATE FUNCTION dbo.NtoD (@N int)
+RETURNS nvarchar(10)
+AS
+BEGIN
+    DECLARE @y int, @d int, @m int
+    IF @N IS NULL OR @N < 1 RETURN NULL
+    SET @y = 1350
+    SET @d = @N - 1
+    WHILE @d >= CASE WHEN (25 * @y + 11) % 33 < 8 THEN 366 ELSE 365 END
+    BEGIN
+        SET @d = @d - CASE WHEN (25 * @y + 11) % 33 < 8 THEN 366 ELSE 365 END
+        SET @y = @y + 1
+    END
+    IF @d < 186
+    BEGIN
+        SET @m = @d / 31 + 1
+        SET @d = @d % 31 + 1
+    END
+    ELSE
+    BEGIN
+        SET @m = (@d - 186) / 30 + 7
+        SET @d = (@d - 186) % 30 + 1
+    END
+    RETURN CAST(@y AS nvarchar(4)) + '/' + RIGHT('0' + CAST(@m AS nvarchar(2)), 2) + '/' + RIGHT('0' + CAST(@d AS nvarchar(2)), 2)
+END
+GO
+-- Tables read by the code search that no earlier script makes.
+IF OBJECT_ID('A_AccSubGroup') IS NULL
+CREATE TABLE A_AccSubGroup (SubGrpCode int NOT NULL PRIMARY KEY, SubGrpDesc nvarchar(200) NOT NULL)
+GO
+IF OBJECT_ID('A_TotalAccIdent') IS NULL
+CREATE TABLE A_TotalAccIdent (TotalAccCode int NOT NULL PRIMARY KEY, TotalAccDesc nvarchar(200) NOT NULL, SubGrpCode int NULL)
+GO
+IF OBJECT_ID('A_AstAccIdent') IS NULL
+CREATE TABLE A_AstAccIdent (AstAccCode int NOT NULL PRIMARY KEY, AstAccDesc nvarchar(200) NOT NULL, TotalAccCode int NULL)
+GO
+IF OBJECT_ID('A_DetailClass') IS NULL
+CREATE TABLE A_DetailClass (ClassCode int NOT NULL PRIMARY KEY, ClassDesc nvarchar(200) NOT NULL, ClassType smallint NULL)
+GO
+IF OBJECT_ID('GoodCategory') IS NULL
+CREATE TABLE GoodCategory (CatCode int NOT NULL PRIMARY KEY, CatName nvarchar(200) NOT NULL, CatType smallint NULL)
+GO
+INSERT INTO Z_ReportDataType (typeId, Description) VALUES (1, N'عددی')
+INSERT INTO Z_ReportDataType (typeId, Description) VALUES (2, N'متنی')
+INSERT INTO Z_ReportDataType (typeId, Description) VALUES (3, N'بلی/خیر')
+INSERT INTO Z_ReportDataType (typeId, Description) VALUES (4, N'تاریخ')
+INSERT INTO Z_ReportDataType (typeId, Description) VALUES (5, N'تاریخ متنی')
+GO
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES
+ (1, 1, N'مساوی', '=', 1), (2, 1, N'مخالف', '<>', 1), (3, 1, N'بزرگتر از', '>', 1), (4, 1, N'کوچکتر از', '<', 1),
+ (5, 1, N'بزرگتر یا مساوی', '>=', 1), (6, 1, N'کوچکتر یا مساوی', '<=', 1), (7, 1, N'بین', 'BETWEEN', 2),
+ (1, 2, N'مساوی', '=', 1), (2, 2, N'مخالف', '<>', 1), (8, 2, N'شامل', 'LIKE', 1),
+ (1, 3, N'مساوی', '=', 1),
+ (1, 4, N'مساوی', '=', 1), (3, 4, N'بعد از', '>', 1), (4, 4, N'قبل از', '<', 1), (5, 4, N'از تاریخ', '>=', 1), (6, 4, N'تا تاریخ', '<=', 1), (7, 4, N'بین', 'BETWEEN', 2),
+ (1, 5, N'مساوی', '=', 1), (3, 5, N'بعد از', '>', 1), (4, 5, N'قبل از', '<', 1), (5, 5, N'از تاریخ', '>=', 1), (6, 5, N'تا تاریخ', '<=', 1), (7, 5, N'بین', 'BETWEEN', 2)
+GO
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (1, N'جستجوي كل', 'SELECT TotalAccCode AS SCode, TotalAccDesc AS SName FROM A_TotalAccIdent')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (2, N'جستجوي معين', 'SELECT AstAccCode AS SCode, AstAccDesc AS SName FROM A_AstAccIdent')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (3, N'جستجوي تفصيل', 'SELECT DetailAccCode AS SCode, DetailAccDesc AS SName FROM A_DetailAccIdent')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (4, N'جستجوي كالا', 'SELECT GoodCode AS SCode, GoodName AS SName FROM Good')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (6, N'جستجوی گروه منابع و مصارف', 'SELECT grpCode AS SCode, grpDesc AS SName FROM R_vwRPLeaveGroup')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (8, N'جستجوي منبع', 'SELECT RPID AS SCode, RPDsc AS SName FROM RecPayType WHERE RPCode = 1')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (9, N'جستجوي مصرف', 'SELECT RPID AS SCode, RPDsc AS SName FROM RecPayType WHERE RPCode = 2')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (10, N'جستجوي پرسنل', 'SELECT PCode AS SCode, LName AS SName FROM P_Personel')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (11, N'جستجوی فعالیت/مراکز هزینه', 'SELECT D.DetailAccCode AS SCode, D.DetailAccDesc AS SName FROM A_DetailAccIdent D JOIN A_DetailClass C ON D.DetailClass = C.ClassCode WHERE C.ClassType IN (7,14,4)')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (12, N'جستجوی شغل', 'SELECT JobCode AS SCode, JobDesc AS SName FROM P_vwJobs')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (13, N'جستجوی واحد', 'SELECT DepCode AS SCode, DepDesc AS SName FROM P_Chart')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (14, N'جستجوی سمت', 'SELECT idBase AS SCode, BaseDesc AS SName FROM P_Base WHERE BaseType = 22')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (15, N'جستجوی اموال', 'SELECT AssetNo AS SCode, AssetName AS SName FROM Ast_Asset')
+GO
+-- Reports the parts open by number (filter screens: the caller runs the returned SELECT) and the report tree of InvAcc.
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES
+ (303, N'تعيين محدوده حركت روي اسناد', NULL, '------', 'GoodRecDlvV', 2, 1, 0, 0, N'فیلتر رسید و حواله'),
+ (305, N'تعيين محدوده ارزيابيها', NULL, '------', 'Ina_vuAdjustDocControl', 2, 1, 0, 0, N'فیلتر كنترل اسناد ارزيابي'),
+ (306, N'انتخاب محدوده اسناد حسابداري انبار', NULL, '------', 'Ina_vuDocItemsBasedRD', 2, 1, 0, 0, N'فیلتر اسناد رسید و حواله'),
+ (307, N'محدوده اسناد صورتحساب', NULL, '------', 'Ina_vuDocItemsBasedFact', 2, 1, 0, 0, N'فیلتر اسناد صورتحساب'),
+ (313, N'اعمال فيلتر براي شمارش انبارگرداني', NULL, '------', 'dbo.Inv_fnINVVerify', 2, 2, 0, 0, N'فیلتر شمارش انبارگرداني'),
+ (503001, N'فهرست كالاها', NULL, '\..\Indiv\', 'Good', 0, 1, 0, 0, N'كالاها با طبقه و واحد'),
+ (503002, N'فهرست انبارها', NULL, '\..\Indiv\', 'Inventory', 0, 1, 0, 0, N'انبارها و تفصيل آنها')
+GO
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES
+ (303, 1, 'RDType', N'نوع (رسید/حواله)', 1, 1, 1, NULL), (303, 2, 'TypeNo', N'نوع سند', 1, 1, 1, NULL),
+ (303, 3, 'FinancYear', N'سال مالي', 2, 1, 1, NULL), (303, 4, 'InvCode', N'كد انبار', 1, 1, 1, NULL),
+ (303, 5, 'RDNo', N'شماره', 1, 7, 1, NULL), (303, 6, 'strDate', N'تاريخ', 5, 7, 1, NULL),
+ (303, 7, 'GoodCode', N'كد كالا', 2, 1, 1, 4), (303, 8, 'UserCode', N'كاربر', 1, 1, 1, NULL), (303, 9, 'idRD', N'شناسه سند', 1, 1, 1, NULL),
+ (305, 1, 'FinancYear', N'سال مالي', 2, 1, 1, NULL), (305, 2, 'RDType', N'نوع (رسید/حواله)', 1, 1, 1, NULL),
+ (305, 3, 'InvCode', N'كد انبار', 1, 1, 1, NULL), (305, 4, 'TypeNo', N'نوع سند', 1, 1, 1, NULL), (305, 5, 'RDNo', N'شماره', 1, 7, 1, NULL),
+ (306, 1, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL), (306, 2, 'InvCode', N'كد انبار', 1, 1, 1, NULL),
+ (306, 3, 'RDNo', N'شماره رسید/حواله', 1, 7, 1, NULL), (306, 4, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3),
+ (307, 1, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL), (307, 2, 'TypeNo', N'نوع صورتحساب', 1, 1, 1, NULL),
+ (307, 3, 'FactNo', N'شماره صورتحساب', 1, 7, 1, NULL), (307, 4, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3), (307, 5, 'TGCode', N'گروه', 1, 1, 1, NULL),
+ (313, 1, '@FinancYear', N'سال مالي', 2, 1, 2, NULL), (313, 2, '@Month', N'ماه', 1, 1, 2, NULL),
+ (313, 3, '@InvCode', N'انبار', 1, 1, 2, NULL), (313, 4, '@GoodCode', N'كد كالا', 2, 1, 2, 4), (313, 5, '@BatchFlag', N'سري ساخت', 1, 1, 2, NULL),
+ (503001, 1, 'GoodCode', N'كد كالا', 2, 1, 1, 4), (503001, 2, 'GoodName', N'نام كالا', 2, 8, 1, NULL),
+ (503001, 3, 'CatCode', N'طبقه', 1, 1, 1, NULL), (503001, 4, 'CountUnit', N'واحد', 2, 1, 1, NULL),
+ (503002, 1, 'InvCode', N'كد انبار', 1, 1, 1, NULL), (503002, 2, 'InvName', N'نام انبار', 2, 8, 1, NULL), (503002, 3, 'DetailCode', N'كد تفصيل', 1, 1, 1, 3)
+GO
+INSERT INTO Z_ReportFieldName (fieldName, persianName, typeId, translated)
+SELECT fieldName, MIN(persianName), MIN(typeId), 1 FROM Z_ReportField WHERE fieldName NOT LIKE '@%' GROUP BY fieldName
+GO
+INSERT INTO Z_ReportGroup (groupId, parentId, name, systemId, GroupOrder) VALUES (1, NULL, N'گزارشهاي پايه', 3, 1)
+INSERT INTO Z_ReportInGroup (groupId, reportId, ReportOrder) VALUES (1, 503001, 1), (1, 503002, 2)
+INSERT INTO Z_ReportSys (reportId, systemId) VALUES (503001, 3), (503002, 3)
+INSERT INTO z_operation (reportId, OpCode) VALUES (503001, 9503001), (503002, 9503002)
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 9503001, N'فهرست كالاها'), (3, 9503002, N'فهرست انبارها')
+INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9503001, 3, 1, 1), (9503002, 3, 1, 1)
+GO
