@@ -8,7 +8,7 @@ Imports System.Drawing.Printing
 Imports System.Drawing
 Imports System.Data
 Imports System.ComponentModel
-Imports telerik = Telerik.WinControls.UI
+Imports Telerik.WinControls.UI
 Imports System.Runtime.InteropServices
 
 
@@ -409,7 +409,7 @@ Partial Friend Class frmGood
 
         ' MoveHandle navigation is skipped while focus is inside a RadAutoCompleteBox, leaving
         ' that box its own key handling.
-        If TryCast(FindFocusedControl(eventSender), telerik.RadAutoCompleteBox) Is Nothing Then
+        If TryCast(FindFocusedControl(eventSender), RadAutoCompleteBox) Is Nothing Then
             MoveHandle((KeyCode))
         End If
 

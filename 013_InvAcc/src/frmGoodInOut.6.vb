@@ -354,7 +354,7 @@ Errorhandler:
         mseRDNo.Text = ""
 
 
-        state = Pub1.enmScreenState.NewState
+        set_state(Pub1.enmScreenState.NewState)
 
         If txtDetailCode.Visible = True And txtDetailCode.Enabled = True Then
             txtDetailCode.Focus()

@@ -35,7 +35,7 @@ Partial Public Class frmGoodInOut
                     End If
                 End If
                 formClear()
-                state = enmScreenState.Load
+                set_state(enmScreenState.Load)
                 mseRDNo.Focus()
             Case "TlbDel"
                 ' Deleting is checked here and again in cmdDelete_Click, which also runs
@@ -142,7 +142,7 @@ Partial Public Class frmGoodInOut
             Exit Sub
         End If
         If Not ModChangeAccess() Then Exit Sub
-        state = enmScreenState.Modify
+        set_state(enmScreenState.Modify)
     End Sub
 
     Private Function ModChangeAccess() As Boolean
@@ -217,7 +217,7 @@ Partial Public Class frmGoodInOut
             Trans = False
             Msg(4)
             ' After a successful delete the form switches to a new, empty document.
-            state = enmScreenState.AddNew
+            set_state(enmScreenState.AddNew)
             cmdSave.Focus()
         Else
             tr.Rollback()

@@ -179,12 +179,6 @@ Partial Public Class frmGoodInOut
     ''' </summary>
     Dim edit As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
 
-    Private WriteOnly Property state() As JMPUB.Pub1.enmScreenState
-        Set(ByVal value As JMPUB.Pub1.enmScreenState)
-            set_state(value)
-        End Set
-    End Property
-
     Private Sub dcmTypeNo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles dcmTypeNo.SelectionChangeCommitted
         If dcmTypeNo.SelectedIndex = -1 Then Exit Sub
         txtTypeNo.Text = dcmTypeNo.SelectedValue
