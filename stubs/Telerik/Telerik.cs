@@ -11,7 +11,6 @@ namespace Telerik.WinControls
 {
     public enum RadFitToSizeMode { FitToParentBounds, FitToParentPadding, FitToParentContent }
     public enum ElementVisibility { Visible, Hidden, Collapsed }
-    public enum RadDropDownStyle { DropDown, DropDownList }
     public enum RadAutoSizeMode { Auto, FitToAvailableSize, WrapAroundChildren }
     public enum ClickMode { Release, Press, Hover }
 
@@ -21,17 +20,14 @@ namespace Telerik.WinControls
         public Rectangle ControlBounds { get; set; }
         public Size MinSize { get; set; }
         public bool StretchVertically { get; set; }
-        public bool StretchHorizontally { get; set; }
         public bool FlipText { get; set; }
         public RadFitToSizeMode FitToSizeMode { get; set; }
-        public ElementVisibility Visibility { get; set; }
         public bool ClipDrawing { get; set; }
         public ClickMode ClickMode { get; set; }
         public bool CanFocus { get; set; }
         public RadAutoSizeMode AutoSizeMode { get; set; }
         public bool ApplyShapeToControl { get; set; }
         public ContentAlignment Alignment { get; set; }
-        public Color BackColor { get; set; }
         internal readonly List<RadElement> Children = new List<RadElement>();
         internal RadElement With(RadElement child) { Children.Add(child); return this; }
         // Children the designer code reaches: made on first use.
@@ -54,10 +50,6 @@ namespace Telerik.WinControls
         string ThemeName { get; set; }
     }
 
-    public static class ThemeResolutionService
-    {
-        public static string ApplicationThemeName { get; set; } = "";
-    }
 }
 
 namespace Telerik.WinControls.Primitives
@@ -96,15 +88,10 @@ namespace Telerik.WinControls.UI.Docking
 
 namespace Telerik.WinControls.Themes
 {
-    public class RadThemeComponentBase : Component
-    {
-        public RadThemeComponentBase() { }
-        public RadThemeComponentBase(IContainer c) { c?.Add(this); }
-        public string ThemeName => GetType().Name.Replace("Theme", "");
-    }
-    public class Office2010BlueTheme : RadThemeComponentBase { public Office2010BlueTheme() { } public Office2010BlueTheme(IContainer c) : base(c) { } }
-    public class BreezeTheme : RadThemeComponentBase { public BreezeTheme() { } public BreezeTheme(IContainer c) : base(c) { } }
-    public class TelerikMetroBlueTheme : RadThemeComponentBase { public TelerikMetroBlueTheme() { } public TelerikMetroBlueTheme(IContainer c) : base(c) { } }
+    // Themes change only the look: these do nothing.
+    public class Office2010BlueTheme : Component { }
+    public class BreezeTheme : Component { }
+    public class TelerikMetroBlueTheme : Component { }
 }
 
 namespace Telerik.WinControls.UI
@@ -123,7 +110,6 @@ namespace Telerik.WinControls.UI
     public enum StripViewItemAlignment { Near, Center, Far }
     public enum StripViewAlignment { Top, Bottom, Left, Right }
     [Flags] public enum StripViewButtons { None = 0, Scroll = 1, Close = 2, ItemList = 4, Auto = 8, All = 15 }
-    public enum SizingMode { None, RightBottom, UpDown, UpDownAndRightBottom }
 
     public class RadButton : Button, RadControl
     {
