@@ -1,7 +1,7 @@
 // Stands in for the Crystal Reports OCX control (AxCrystal.AxCrystalReport) and its enums (Crystal.*).
 // The .rpt files are not here: Action = 1 runs the report's query (SQLQuery, else the stored procedure named
-// in DataFiles(0) with StoredProcParam, else the selection formula over its table) on the database named by
-// Connect and shows the rows in a preview window that can print them.
+// in DataFiles(0) with StoredProcParam, else a simple selection formula as a WHERE on its table) on the database
+// named by Connect and shows the rows in a preview window that can print them.
 using System;
 using System.Collections.Generic;
 using System.ComponentModel;
@@ -82,10 +82,11 @@ namespace AxCrystal
         public short PrintReport()
         {
             LastErrorString = "";
-            string sql = BuildQuery();
+            var args = new List<object>();
+            string sql = BuildQuery(args);
             var table = new DataTable();
             if (sql != "")
-                try { Fill(sql, table); } catch (Exception ex) { LastErrorString = ex.Message; }
+                try { Fill(sql, args, table); } catch (Exception ex) { LastErrorString = ex.Message; }
             var info = new List<string> { ReportFileName };
             if (ReportTitle != "") info.Add(ReportTitle);
             info.AddRange(Formulas.Items.Values.Where(f => f != ""));
@@ -97,26 +98,38 @@ namespace AxCrystal
             return (short)(LastErrorString == "" ? 0 : 1);
         }
 
-        string BuildQuery()
+        // One "{table.field} op value" term of a selection formula.
+        const string Term = @"\{(\w+)\.(\w+)\}\s*(=|<>|>=|<=|>|<)\s*(?:'([^']*)'|""([^""]*)""|(-?[\d.]+))";
+
+        // The query the report would run, new SQL taking its values as parameters @p0, @p1, ...
+        string BuildQuery(List<object> args)
         {
             if (SQLQuery.Trim() != "") return SQLQuery;
             string file = DataFiles[0];
             if (file != "")
             {
-                string proc = file.Split(';')[0];
-                var args = StoredProcParam.Items.Values.Select(v => "'" + v.Replace("'", "''") + "'");
-                return "EXEC " + proc + " " + string.Join(", ", args);
+                args.AddRange(StoredProcParam.Items.Values);
+                return "EXEC " + file.Split(';')[0] + " " + string.Join(", ", args.Select((v, i) => "@p" + i));
             }
-            var tables = Regex.Matches(SelectionFormula, @"\{([^.{}]+)\.[^{}]+\}").Cast<Match>().Select(m => m.Groups[1].Value).Distinct().ToList();
-            if (tables.Count != 1) return "";
-            string where = Regex.Replace(SelectionFormula, @"\{[^.{}]+\.([^{}]+)\}", "[$1]").Replace('"', '\'');
-            var order = SortFields.Items.Values.Select(f => Regex.Replace(f, @"^([+-])\{[^.{}]+\.([^{}]+)\}$", m => "[" + m.Groups[2].Value + "]" + (m.Groups[1].Value == "-" ? " DESC" : "")));
-            string sql = "SELECT * FROM " + tables[0] + (where.Trim() != "" ? " WHERE " + where : "");
-            return order.Any() ? sql + " ORDER BY " + string.Join(", ", order) : sql;
+            // Only formulas made of such terms joined by And/Or are translated into a WHERE on their one table.
+            if (!Regex.IsMatch(SelectionFormula, @"^\s*" + Term + @"(\s+(and|or)\s+" + Term + @")*\s*$", RegexOptions.IgnoreCase)) return "";
+            var terms = Regex.Matches(SelectionFormula, Term).Cast<Match>().ToList();
+            if (terms.Select(m => m.Groups[1].Value.ToUpperInvariant()).Distinct().Count() != 1) return "";
+            var where = new System.Text.StringBuilder();
+            for (int i = 0; i < terms.Count; i++)
+            {
+                var g = terms[i].Groups;
+                args.Add(!g[6].Success ? (g[4].Success ? g[4].Value : g[5].Value) : long.TryParse(g[6].Value, out var n) ? n : (object)double.Parse(g[6].Value, System.Globalization.CultureInfo.InvariantCulture));
+                if (i > 0) where.Append(" " + SelectionFormula.Substring(terms[i - 1].Index + terms[i - 1].Length, terms[i].Index - terms[i - 1].Index - terms[i - 1].Length).Trim().ToUpperInvariant() + " ");
+                where.Append("[" + g[2].Value + "] " + g[3].Value + " @p" + i);
+            }
+            var order = SortFields.Items.Values.Select(f => Regex.Match(f, @"^([+-])\{\w+\.(\w+)\}$")).Where(m => m.Success)
+                .Select(m => "[" + m.Groups[2].Value + "]" + (m.Groups[1].Value == "-" ? " DESC" : "")).ToList();
+            return "SELECT * FROM " + terms[0].Groups[1].Value + " WHERE " + where + (order.Any() ? " ORDER BY " + string.Join(", ", order) : "");
         }
 
         // Connect is "DSN=...;DSQ=database;UID=...;PWD=..." (or "Driver=..."): ODBC first, else SqlClient to the same server.
-        void Fill(string sql, DataTable table)
+        void Fill(string sql, List<object> args, DataTable table)
         {
             var parts = Connect.Split(';').Select(p => p.Split(new[] { '=' }, 2)).Where(p => p.Length == 2)
                 .GroupBy(p => p[0].Trim().ToUpperInvariant()).ToDictionary(g => g.Key, g => g.First()[1].Trim());
@@ -125,19 +138,30 @@ namespace AxCrystal
             try
             {
                 string odbc = Connect + (Get("DSQ") != "" && Get("DATABASE") == "" ? ";Database=" + Get("DSQ") : "");
-                using (var cn = new OdbcConnection(odbc)) { Run(cn, sql, table); return; }
+                using (var cn = new OdbcConnection(odbc)) { Run(cn, args.Count > 0 ? Regex.Replace(sql, @"@p\d+", "?") : sql, args, table); return; }
             }
             catch (Exception ex) { odbcError = ex; }
             if (Get("DSN") == "" && Get("SERVER") == "") throw odbcError;
             var b = new SqlConnectionStringBuilder { DataSource = Get("SERVER") != "" ? Get("SERVER") : Get("DSN"), InitialCatalog = Get("DSQ") != "" ? Get("DSQ") : Get("DATABASE") };
             if (Get("UID") != "") { b.UserID = Get("UID"); b.Password = Get("PWD"); } else b.IntegratedSecurity = true;
-            using (var cn = new SqlConnection(b.ConnectionString)) Run(cn, sql, table);
+            using (var cn = new SqlConnection(b.ConnectionString)) Run(cn, sql, args, table);
         }
 
-        static void Run(DbConnection cn, string sql, DataTable table)
+        static void Run(DbConnection cn, string sql, List<object> args, DataTable table)
         {
             cn.Open();
-            using (var cmd = cn.CreateCommand()) { cmd.CommandText = sql; using (var r = cmd.ExecuteReader()) table.Load(r); }
+            using (var cmd = cn.CreateCommand())
+            {
+                cmd.CommandText = sql;
+                for (int i = 0; i < args.Count; i++)
+                {
+                    var p = cmd.CreateParameter();
+                    p.ParameterName = "@p" + i;
+                    p.Value = args[i];
+                    cmd.Parameters.Add(p);
+                }
+                using (var r = cmd.ExecuteReader()) table.Load(r);
+            }
         }
 
         const int RowsPerPage = 40;
