@@ -63,31 +63,38 @@ namespace Stimulsoft.Report
             return text;
         }
 
-        void Draw(Graphics g, PointF origin, bool rows)
+        void DrawTexts(Graphics g, PointF origin)
         {
-            float y = origin.Y;
             foreach (var t in Pages[0].Components.OfType<StiText>().Where(t => t.Enabled))
-            {
                 g.DrawString(t.Text, t.Font, Brushes.Black, origin.X + t.Location.X, origin.Y + t.Location.Y);
-                y = Math.Max(y, origin.Y + t.Location.Y + t.Font.GetHeight(g));
-            }
-            if (!rows) return;
-            using (var font = new Font("Tahoma", 9))
-                foreach (var d in data)
-                {
-                    var table = d.Value as DataTable ?? (d.Value as DataView)?.ToTable();
-                    if (table == null) continue;
-                    var lines = new[] { string.Join(" | ", table.Columns.Cast<DataColumn>().Select(c => c.ColumnName)) }
-                        .Concat(table.Rows.Cast<DataRow>().Select(r => string.Join(" | ", r.ItemArray)));
-                    foreach (var line in lines) { g.DrawString(line, font, Brushes.Black, origin.X, y); y += font.GetHeight(g); }
-                }
         }
 
+        // Prints the texts on the first page, then the registered rows as lines, page after page.
         public void Print()
         {
-            using (var doc = new PrintDocument { DocumentName = file })
+            var lines = new List<string>();
+            foreach (var table in data.Select(d => d.Value as DataTable ?? (d.Value as DataView)?.ToTable()).Where(t => t != null))
             {
-                doc.PrintPage += (s, e) => Draw(e.Graphics, e.MarginBounds.Location, true);
+                lines.Add(string.Join(" | ", table.Columns.Cast<DataColumn>().Select(c => c.ColumnName)));
+                lines.AddRange(table.Rows.Cast<DataRow>().Select(r => string.Join(" | ", r.ItemArray)));
+            }
+            int next = 0, page = 0;
+            using (var doc = new PrintDocument { DocumentName = file })
+            using (var font = new Font("Tahoma", 9))
+            {
+                doc.PrintPage += (s, e) =>
+                {
+                    float y = e.MarginBounds.Top;
+                    if (page++ == 0)
+                    {
+                        DrawTexts(e.Graphics, e.MarginBounds.Location);
+                        var texts = Pages[0].Components.OfType<StiText>().Where(t => t.Enabled).ToList();
+                        if (texts.Any()) y += texts.Max(t => t.Location.Y + t.Font.GetHeight(e.Graphics));
+                    }
+                    for (; next < lines.Count && y + font.GetHeight(e.Graphics) <= e.MarginBounds.Bottom; next++, y += font.GetHeight(e.Graphics))
+                        e.Graphics.DrawString(lines[next], font, Brushes.Black, e.MarginBounds.Left, y);
+                    e.HasMorePages = next < lines.Count;
+                };
                 doc.Print();
             }
         }
@@ -96,7 +103,7 @@ namespace Stimulsoft.Report
         {
             var form = new Form { Text = file, Width = 900, Height = 600 };
             var page = new Panel { Dock = DockStyle.Fill, BackColor = Color.White, AutoScroll = true };
-            page.Paint += (s, e) => Draw(e.Graphics, PointF.Empty, false);
+            page.Paint += (s, e) => DrawTexts(e.Graphics, PointF.Empty);
             foreach (var d in data)
                 page.Controls.Add(new DataGridView { Dock = DockStyle.Top, Height = 400, DataSource = d.Value, ReadOnly = true, AllowUserToAddRows = false });
             var print = new Button { Text = "چاپ", Dock = DockStyle.Top };
