@@ -16,8 +16,6 @@ namespace Microsoft.VisualBasic.Compatibility.VB6
         public void EndInit() { }
         public System.Collections.IEnumerator GetEnumerator() => items.Values.GetEnumerator();
         public short Count => (short)items.Count;
-        public short LBound() => items.Count == 0 ? (short)0 : System.Linq.Enumerable.First(items.Keys);
-        public short UBound() => items.Count == 0 ? (short)-1 : System.Linq.Enumerable.Last(items.Keys);
 
         public short GetIndex(Control o)
         {
