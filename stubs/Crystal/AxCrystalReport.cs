@@ -77,7 +77,7 @@ namespace AxCrystal
             using (var d = new PrintDialog { PrinterSettings = printer }) d.ShowDialog();
         }
 
-        public int Action { get => 0; set { if (value == 1) PrintReport(); } }
+        public int Action { set { if (value == 1) PrintReport(); } }
 
         public short PrintReport()
         {

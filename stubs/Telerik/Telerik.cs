@@ -182,7 +182,8 @@ namespace Telerik.WinControls.UI
         public RadDirection ExpandDirection { get; set; }
         public Rectangle OwnerBoundsCache { get; set; }
         public RadVerticalAlignment VerticalHeaderAlignment { get; set; }
-        public void Expand() { Visible = true; PanelContainer.Visible = true; }
+        // The panel never collapses here, so it is always expanded.
+        public void Expand() { }
         public Panel PanelContainer { get; }
         public RadCollapsiblePanel() { PanelContainer = new Panel { Dock = DockStyle.Fill }; Controls.Add(PanelContainer); }
         public void BeginInit() { }
