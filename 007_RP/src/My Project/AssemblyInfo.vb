@@ -1,0 +1,4 @@
+' Assembly attributes (GenerateAssemblyInfo is off).
+Imports System.Reflection
+<Assembly: AssemblyTitle("RP")>
+<Assembly: AssemblyProduct("RP")>
