@@ -1,0 +1,1180 @@
+// Stands in for SQL Server: runs T-SQL batches, procedures and functions on a SQLite file per database.
+using Microsoft.Data.Sqlite;
+
+namespace SqlServer;
+
+class Stmt
+{
+    public string Kind = ""; public int A, B;
+    public List<Tok> T;
+    public List<Stmt> Body; public Stmt Then, Else; public int CondA, CondB;
+}
+
+class Frame
+{
+    public Dictionary<string, object> Vars = new(StringComparer.OrdinalIgnoreCase);
+    public Dictionary<string, string> Types = new(StringComparer.OrdinalIgnoreCase);
+    public Dictionary<string, string> TableVars = new(StringComparer.OrdinalIgnoreCase);
+    public Dictionary<string, (List<object[]> rows, int pos, int a, int b, List<Tok> t)> Cursors = new(StringComparer.OrdinalIgnoreCase);
+    public List<string> Temps = new();
+    public object Ret; public string Proc = "";
+}
+
+class Routine
+{
+    public string Kind = "P", Name = "", RetType = "", TableVar;
+    public List<(string name, string type, List<Tok> def, bool output)> Params = new();
+    public List<Stmt> Body; public List<Tok> T; public int SelA, SelB, ColsA, ColsB;
+}
+
+enum Flow { Normal, Break, Continue, Return }
+
+class Engine
+{
+    public string DbName, User;
+    SqliteConnection cn;
+    readonly Translator tr;
+    Frame frame = new();
+    int tranCount, tempSeq;
+    long rowCount; int fetchStatus = -1;
+    bool noCount;
+    Output output;
+    SqlError lastError;
+    readonly HashSet<string> attached = new(StringComparer.OrdinalIgnoreCase);
+    static readonly Dictionary<string, Routine> routineCache = new();
+    static readonly object initLock = new();
+
+    public Engine(string db, string user)
+    {
+        User = user; tr = new Translator(this);
+        Open(db);
+    }
+
+    static string FileOf(string db) => Path.Combine(Program.DataDir, db.ToLowerInvariant() + ".db");
+
+    void Open(string db)
+    {
+        cn?.Dispose();
+        DbName = db;
+        string file = FileOf(db);
+        lock (initLock)
+        {
+            bool fresh = !File.Exists(file);
+            cn = new SqliteConnection($"Data Source={file};Default Timeout=30;Pooling=False");
+            cn.Open();
+            Register();
+            Exec("PRAGMA journal_mode=WAL");
+            Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT)");
+            SysViews();
+            if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
+        }
+    }
+
+    public void Close() { try { cn?.Dispose(); } catch { } }
+
+    void RunSchema()
+    {
+        if (!Directory.Exists(Program.SchemaDir)) return;
+        foreach (var f in Directory.GetFiles(Program.SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x), StringComparer.Ordinal))
+        {
+            var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            foreach (var b in batches)
+            {
+                if (b.Trim() == "") continue;
+                var o = new Output(new TdsWriter(), null);
+                try { RunBatchCore(b, new Frame(), o); }
+                catch (Exception e) { Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
+            }
+        }
+    }
+
+    void Exec(string sql)
+    {
+        using var c = cn.CreateCommand(); c.CommandText = sql; c.ExecuteNonQuery();
+    }
+    object Scalar(string sql, params (string, object)[] ps)
+    {
+        using var c = cn.CreateCommand(); c.CommandText = sql;
+        foreach (var (n, v) in ps) c.Parameters.AddWithValue(n, v ?? DBNull.Value);
+        var r = c.ExecuteScalar();
+        return r is DBNull ? null : r;
+    }
+
+    void SysViews()
+    {
+        const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
+        const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, lower(p.type) AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
+        Exec($"CREATE TEMP VIEW IF NOT EXISTS sysobjects AS {objs}");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_objects\" AS SELECT * FROM sysobjects");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_tables\" AS SELECT * FROM sysobjects WHERE xtype = 'U'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_views\" AS SELECT * FROM sysobjects WHERE xtype = 'V'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_procedures\" AS SELECT * FROM sysobjects WHERE xtype = 'P'");
+        Exec($"CREATE TEMP VIEW IF NOT EXISTS \"sys_columns\" AS {cols}");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS syscolumns AS SELECT * FROM \"sys_columns\"");
+        Exec($"CREATE TEMP VIEW IF NOT EXISTS \"information_schema_columns\" AS {cols}");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_tables\" AS SELECT 'db' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'V' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sysobjects WHERE xtype IN ('U','V')");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
+    }
+
+    // ---- hooks the translator calls ----
+    public string TableVar(string v) => frame.TableVars.TryGetValue(v, out var t) ? t : null;
+
+    public string AttachDb(string db)
+    {
+        if (db.Equals(DbName, StringComparison.OrdinalIgnoreCase)) return null;
+        if (db.Equals("tempdb", StringComparison.OrdinalIgnoreCase)) return "temp";
+        if (attached.Contains(db)) return db;
+        if (!File.Exists(FileOf(db))) new Engine(db, User).Close();
+        using (var c = cn.CreateCommand()) { c.CommandText = $"ATTACH DATABASE @f AS {Translator.Quote(db)}"; c.Parameters.AddWithValue("@f", FileOf(db)); c.ExecuteNonQuery(); }
+        attached.Add(db);
+        return db;
+    }
+
+    public string RoutineKind(string name) => Scalar("SELECT kind FROM main.__procs WHERE name = @n", ("@n", name)) as string;
+
+    Routine GetRoutine(string name)
+    {
+        var body = Scalar("SELECT body FROM main.__procs WHERE name = @n", ("@n", name)) as string;
+        if (body == null) return null;
+        lock (routineCache)
+        {
+            if (routineCache.TryGetValue(body, out var r)) return r;
+            r = ParseRoutine(Lexer.Lex(body));
+            routineCache[body] = r; return r;
+        }
+    }
+
+    // A table-valued function used in FROM: run it into a temp table and use that table.
+    public string Materialize(string fn, List<string> args, Translated t)
+    {
+        var r = GetRoutine(fn);
+        var vals = args.Count == 0 ? new object[0] : Row("SELECT " + string.Join(", ", args), t);
+        string name = "#tvf" + (++tempSeq);
+        var f = NewFrame(r, vals.Select(v => (v, false)).ToList(), null);
+        var keep = frame; frame = f;
+        try
+        {
+            if (r.Kind == "IF")
+            {
+                var q = tr.Query(r.T, r.SelA, r.SelB);
+                Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS {q.Sql}", q, false);
+            }
+            else
+            {
+                RunStmts(r.Body, new Output(new TdsWriter(), null));
+                Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS SELECT * FROM {Translator.Quote(f.TableVars[r.TableVar])}", new Translated(), false);
+            }
+        }
+        finally { DropTemps(f); frame = keep; }
+        frame.Temps.Add(name);
+        return name;
+    }
+
+    // ---- running SQL on SQLite ----
+    class Result { public List<string> Names = new(), Decls = new(); public List<object[]> Rows = new(); public int Affected; }
+
+    Result Run(string sql, Translated t, bool read = true)
+    {
+        Program.Trace("  sqlite: " + sql);
+        using var c = cn.CreateCommand();
+        c.CommandText = sql;
+        foreach (var v in t.Vars)
+        {
+            object val;
+            if (v.StartsWith("@__"))
+                val = v[3..].ToLowerInvariant() switch
+                {
+                    "rowcount" => rowCount, "fetch_status" => (long)fetchStatus, "trancount" => (long)tranCount, "error" => (long)(lastError?.Number ?? 0),
+                    "spid" => 51L, "version" => "Microsoft SQL Server (stand-in on SQLite)", "servername" => "SQLSTANDIN", "language" => "us_english", "nestlevel" => 1L,
+                    _ => null
+                };
+            else if (!frame.Vars.TryGetValue(v, out val)) throw new SqlError(137, $"Must declare the scalar variable \"{v}\".");
+            c.Parameters.AddWithValue(v, val ?? DBNull.Value);
+        }
+        var res = new Result();
+        try
+        {
+            using var r = c.ExecuteReader();
+            do
+            {
+                if (r.FieldCount == 0) continue;
+                for (int i = 0; i < r.FieldCount; i++) { res.Names.Add(r.GetName(i)); res.Decls.Add(Decl(r, i)); }
+                while (r.Read())
+                {
+                    var row = new object[r.FieldCount];
+                    for (int i = 0; i < row.Length; i++) { var x = r.GetValue(i); row[i] = x is DBNull ? null : x; }
+                    res.Rows.Add(row);
+                }
+                break;
+            } while (r.NextResult());
+            res.Affected = r.RecordsAffected;
+        }
+        catch (SqliteException e) { throw Map(e, sql); }
+        return res;
+    }
+
+    static readonly System.Reflection.FieldInfo recField = typeof(SqliteDataReader).GetField("_record", System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance);
+    // The declared type with its arguments ("decimal(18,2)"), which GetDataTypeName cuts short.
+    static string Decl(SqliteDataReader r, int i)
+    {
+        try
+        {
+            var rec = recField.GetValue(r);
+            var h = (SQLitePCL.sqlite3_stmt)rec.GetType().GetProperty("Handle", System.Reflection.BindingFlags.Public | System.Reflection.BindingFlags.NonPublic | System.Reflection.BindingFlags.Instance).GetValue(rec);
+            return SQLitePCL.raw.sqlite3_column_decltype(h, i).utf8_to_string();
+        }
+        catch { return null; }
+    }
+
+    static SqlError Map(SqliteException e, string sql)
+    {
+        string m = e.Message; int p = m.IndexOf("'"); m = p >= 0 && m.StartsWith("SQLite Error") ? m[(p + 1)..].TrimEnd('.', '\'') : m;
+        Console.Error.WriteLine($"SQL error: {m}\n  in: {sql}");
+        string Tail(string k) { int i = m.IndexOf(k); return i < 0 ? "" : m[(i + k.Length)..].Trim(); }
+        if (m.Contains("UNIQUE constraint failed")) return new SqlError(2627, $"Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object 'dbo.{Tail("failed:").Split('.')[0]}'.");
+        if (m.Contains("NOT NULL constraint failed")) { var x = Tail("failed:").Split('.'); return new SqlError(515, $"Cannot insert the value NULL into column '{x[^1]}', table '{x[0]}'; column does not allow nulls. INSERT fails."); }
+        if (m.Contains("FOREIGN KEY constraint failed")) return new SqlError(547, "The statement conflicted with a FOREIGN KEY constraint.");
+        if (m.Contains("no such table:")) return new SqlError(208, $"Invalid object name '{Tail("no such table:")}'.");
+        if (m.Contains("no such column:")) return new SqlError(207, $"Invalid column name '{Tail("no such column:")}'.");
+        if (m.Contains("no such function:")) return new SqlError(195, $"'{Tail("no such function:")}' is not a recognized built-in function name.");
+        if (m.Contains("already exists")) return new SqlError(2714, $"There is already an object named '{m.Split(' ').Skip(1).FirstOrDefault()?.Trim('"')}' in the database.");
+        if (m.Contains("syntax error")) return new SqlError(102, $"Incorrect syntax: {m}");
+        return e.InnerException is SqlError se ? se : new SqlError(50000, m);
+    }
+
+    object[] Row(string sql, Translated t)
+    {
+        var r = Run(sql, t);
+        return r.Rows.Count > 0 ? r.Rows[0] : new object[r.Names.Count];
+    }
+
+    // ---- batches ----
+    public void RunBatch(string sql, Frame f, Output o)
+    {
+        Program.Trace("batch: " + sql);
+        try { RunBatchCore(sql, f ?? new Frame(), o); }
+        catch (Exception e) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); }
+    }
+
+    void RunBatchCore(string sql, Frame f, Output o)
+    {
+        var ts = Lexer.Lex(sql);
+        var stmts = new Parser(ts).Block(true);
+        var keep = frame; var keepOut = output; frame = f; output = o;
+        try { RunStmts(stmts, o); }
+        finally { foreach (var tv in f.TableVars.Values) f.Temps.Add(tv); DropTemps(f); frame = keep; output = keepOut; }
+    }
+
+    void DropTemps(Frame f)
+    {
+        foreach (var t in f.Temps) try { Exec($"DROP TABLE IF EXISTS temp.{Translator.Quote(t)}"); } catch { }
+        f.Temps.Clear();
+    }
+
+    public Dictionary<string, object> RunRpc(string name, List<RpcParam> ps, Output o, out int? status)
+    {
+        status = 0;
+        name = StripName(name);
+        Program.Trace($"rpc: {name} " + string.Join(", ", ps.Select(p => p.Name + "=" + Conv.ToStr(p.Value))));
+        var f = new Frame();
+        try
+        {
+            switch (name.ToLowerInvariant())
+            {
+                case "sp_executesql":
+                    {
+                        foreach (var p in ps.Skip(2)) { f.Vars[p.Name] = p.Value; }
+                        Typed(f, ps.Count > 1 ? Conv.ToStr(ps[1].Value) : null);
+                        o.Depth = 1;
+                        RunBatchCore(Conv.ToStr(ps[0].Value) ?? "", f, o);
+                        o.Depth = 0;
+                        return ps.Where(p => p.Output).ToDictionary(p => p.Name.ToLowerInvariant(), p => f.Vars.TryGetValue(p.Name, out var v) ? v : null);
+                    }
+                case "sp_prepexec": case "sp_prepare":
+                    {
+                        int h = prepared.Count + 1;
+                        prepared[h] = (Conv.ToStr(ps[1].Value), Conv.ToStr(ps[2].Value));
+                        var outs = new Dictionary<string, object> { [ps[0].Name.ToLowerInvariant()] = (long)h };
+                        if (name.Equals("sp_prepexec", StringComparison.OrdinalIgnoreCase)) ExecPrepared(h, ps.Skip(3), f, o);
+                        return outs;
+                    }
+                case "sp_execute": ExecPrepared((int)Conv.ToLong(ps[0].Value), ps.Skip(1), f, o); return new();
+                case "sp_unprepare": return new();
+            }
+            var args = ps.Select(p => (p.Name, p.Value, p.Output)).ToList();
+            var outVals = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+            frame = f; output = o;
+            status = CallProc(name, args.Select(a => (a.Name, a.Value, a.Output)).ToList(), outVals, o);
+            return outVals.ToDictionary(k => k.Key.ToLowerInvariant(), k => k.Value);
+        }
+        catch (Exception e) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
+    }
+
+    readonly Dictionary<int, (string decl, string sql)> prepared = new();
+    void ExecPrepared(int h, IEnumerable<RpcParam> ps, Frame f, Output o)
+    {
+        var (decl, sql) = prepared[h];
+        var names = (decl ?? "").Split(',').Select(x => x.Trim().Split(' ')[0]).ToList();
+        int i = 0;
+        foreach (var p in ps) { f.Vars[p.Name != "" ? p.Name : i < names.Count ? names[i] : "@P" + (i + 1)] = p.Value; i++; }
+        RunBatchCore(sql, f, o);
+    }
+
+    static void Typed(Frame f, string decl)
+    {
+        if (string.IsNullOrEmpty(decl)) return;
+        var ts = Lexer.Lex(decl);
+        for (int i = 0; i < ts.Count; i++)
+            if (ts[i].K == K.Var && i + 1 < ts.Count && ts[i + 1].K == K.Word)
+            {
+                string ty = ts[i + 1].V;
+                f.Types[ts[i].V] = ty;
+                if (!f.Vars.ContainsKey(ts[i].V)) f.Vars[ts[i].V] = null;
+            }
+    }
+
+    static string StripName(string n)
+    {
+        var parts = Lexer.Lex(n);
+        return parts.Count == 1 ? parts[0].Last : n;
+    }
+
+    public void Begin()
+    {
+        if (tranCount == 0) Exec("BEGIN IMMEDIATE");
+        tranCount++;
+    }
+    public void Commit()
+    {
+        if (tranCount == 0) throw new SqlError(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.");
+        if (--tranCount == 0) Exec("COMMIT");
+    }
+    public void Rollback()
+    {
+        if (tranCount == 0) throw new SqlError(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.");
+        tranCount = 0; Exec("ROLLBACK");
+    }
+
+    // ---- statements ----
+    Flow RunStmts(List<Stmt> ss, Output o)
+    {
+        foreach (var s in ss)
+        {
+            var fl = RunStmt(s, o);
+            if (fl != Flow.Normal) return fl;
+        }
+        return Flow.Normal;
+    }
+
+    Flow RunStmt(Stmt s, Output o)
+    {
+        var t = s.T;
+        switch (s.Kind)
+        {
+            case "block": return RunStmts(s.Body, o);
+            case "if": return Cond(s) ? RunStmt(s.Then, o) : s.Else != null ? RunStmt(s.Else, o) : Flow.Normal;
+            case "while":
+                while (Cond(s))
+                {
+                    var fl = RunStmt(s.Then, o);
+                    if (fl == Flow.Break) break;
+                    if (fl == Flow.Return) return fl;
+                }
+                return Flow.Normal;
+            case "break": return Flow.Break;
+            case "continue": return Flow.Continue;
+            case "return":
+                if (s.B > s.A + 1) frame.Ret = Eval(t, s.A + 1, s.B);
+                return Flow.Return;
+            case "try":
+                try { return RunStmts(s.Body, o); }
+                catch (SqlError e) { lastError = e; return RunStmt(s.Else, o); }
+            case "declare": Declare(t, s.A + 1, s.B); return Flow.Normal;
+            case "set": Set(t, s.A + 1, s.B); return Flow.Normal;
+            case "exec": case "execute": Execute(t, s.A + 1, s.B, o); return Flow.Normal;
+            case "procname": Execute(t, s.A, s.B, o); return Flow.Normal;
+            case "print": o.Info(Conv.ToStr(Eval(t, s.A + 1, s.B)) ?? ""); return Flow.Normal;
+            case "raiserror": case "throw": Raise(s); return Flow.Normal;
+            case "begintran": Begin(); o.TranEvent(8); return Flow.Normal;
+            case "commit": if (tranCount > 0) { Commit(); if (tranCount == 0) o.TranEvent(9); } return Flow.Normal;
+            case "rollback": if (tranCount > 0) { Rollback(); o.TranEvent(10); } return Flow.Normal;
+            case "save": return Flow.Normal;
+            case "use": Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
+            case "routine": CreateRoutine(s); return Flow.Normal;
+            case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
+            case "grant": case "deny": case "revoke": case "goto": case "waitfor": return Flow.Normal;
+            case "backup": Backup(s); return Flow.Normal;
+            case "end": case "else": throw new SqlError(156, $"Incorrect syntax near the keyword '{t[s.A].V}'.");
+        }
+        Sql(s, o);
+        return Flow.Normal;
+    }
+
+    bool Cond(Stmt s)
+    {
+        var q = new Translated();
+        var e = tr.Expr(s.T, s.CondA, s.CondB, q);
+        var r = Row($"SELECT CASE WHEN {e} THEN 1 ELSE 0 END", q);
+        return r[0] is long l && l == 1;
+    }
+
+    object Eval(List<Tok> t, int a, int b)
+    {
+        if (b == a + 1)
+        {
+            var x = t[a];
+            if (x.K == K.Str) return x.V;
+            if (x.K == K.Num) return x.V.Contains('.') || x.V.Contains('e') || x.V.Contains('E') ? double.Parse(x.V, System.Globalization.CultureInfo.InvariantCulture) : long.Parse(x.V);
+            if (x.Is("NULL")) return null;
+            if (x.K == K.Var && !x.V.StartsWith("@@") && frame.Vars.TryGetValue(x.V, out var v)) return v;
+        }
+        if (b == a + 2 && t[a].IsOp("-") && t[a + 1].K == K.Num) return Conv.Cast("float", Eval(t, a + 1, b)) is double d ? (t[a + 1].V.Contains('.') ? -d : (object)(long)-d) : null;
+        var q = new Translated();
+        var e = tr.Expr(t, a, b, q);
+        return Row("SELECT " + e, q)[0];
+    }
+
+    void Assign(string v, object val)
+    {
+        if (!frame.Vars.ContainsKey(v)) throw new SqlError(137, $"Must declare the scalar variable \"{v}\".");
+        frame.Vars[v] = frame.Types.TryGetValue(v, out var ty) && ty != null ? Conv.Cast(ty, val) : val;
+    }
+
+    static List<(int a, int b)> SplitCommas(List<Tok> t, int a, int b)
+    {
+        var r = new List<(int, int)>(); int depth = 0, st = a, cd = 0;
+        for (int i = a; i < b; i++)
+        {
+            if (t[i].IsOp("(")) depth++; else if (t[i].IsOp(")")) depth--;
+            else if (t[i].Is("CASE")) cd++; else if (t[i].Is("END")) cd--;
+            else if (t[i].IsOp(",") && depth == 0 && cd == 0) { r.Add((st, i)); st = i + 1; }
+        }
+        if (b > st) r.Add((st, b));
+        return r;
+    }
+
+    static int TypeEnd(List<Tok> t, int i, int b)
+    {
+        i++;
+        if (i < b && t[i].IsOp("(")) { int d = 0; do { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--; i++; } while (d > 0 && i < b); }
+        return i;
+    }
+    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.V));
+
+    void Declare(List<Tok> t, int a, int b)
+    {
+        foreach (var (x, y) in SplitCommas(t, a, b))
+        {
+            string v = t[x].V; int i = x + 1;
+            if (i < y && t[i].Is("AS")) i++;
+            if (i < y && t[i].Is("CURSOR"))
+            {
+                int f = i; while (f < y && !t[f].Is("FOR")) f++;
+                frame.Cursors[v] = (null, 0, f + 1, b, t); return;
+            }
+            if (i < y && t[i].Is("TABLE"))
+            {
+                string name = v + "_" + (++tempSeq);
+                frame.TableVars[v] = name;
+                Exec($"CREATE TEMP TABLE {Translator.Quote(name)} {TableBody(t, i + 1, y, out _)}");
+                continue;
+            }
+            int te = TypeEnd(t, i, y);
+            frame.Types[v] = TypeStr(t, i, te);
+            frame.Vars[v] = null;
+            if (te < y && t[te].IsOp("=")) Assign(v, Eval(t, te + 1, y));
+        }
+    }
+
+    void Set(List<Tok> t, int a, int b)
+    {
+        if (t[a].K != K.Var)
+        {
+            if (t[a].Is("NOCOUNT")) noCount = t[a + 1].Is("ON");
+            return;
+        }
+        string v = t[a].V; string op = t[a + 1].V;
+        var val = Eval(t, a + 2, b);
+        if (op == "+=") val = Conv.Add(frame.Vars.GetValueOrDefault(v), val);
+        else if (op == "-=") val = Conv.ToDouble(frame.Vars.GetValueOrDefault(v)) - Conv.ToDouble(val);
+        Assign(v, val);
+    }
+
+    void Raise(Stmt s)
+    {
+        var t = s.T; int a = s.A + 1, b = s.B;
+        if (a < b && t[a].IsOp("(")) { a++; int d = 1; int j = a; for (; j < b; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && --d == 0) break; } b = j; }
+        var parts = SplitCommas(t, a, b);
+        if (s.Kind == "throw")
+        {
+            if (parts.Count == 0) throw lastError ?? new SqlError(50000, "");
+            throw new SqlError((int)Conv.ToLong(Eval(t, parts[0].a, parts[0].b)), Conv.ToStr(Eval(t, parts[1].a, parts[1].b)));
+        }
+        var msg = Eval(t, parts[0].a, parts[0].b);
+        int sev = parts.Count > 1 ? (int)Conv.ToLong(Eval(t, parts[1].a, parts[1].b)) : 16;
+        string text = msg is long n ? $"Error {n}" : Conv.ToStr(msg) ?? "";
+        var args = parts.Skip(3).Select(p => Eval(t, p.a, p.b)).ToList();
+        int k = 0;
+        text = System.Text.RegularExpressions.Regex.Replace(text, @"%[-+ 0#]*\d*(?:\.\d+)?[dsiuxX]", m => k < args.Count ? Conv.ToStr(args[k++]) : m.Value);
+        if (sev <= 10) { output.Info(text); return; }
+        throw new SqlError(msg is long nn ? (int)nn : 50000, text) { Severity = Math.Min(sev, 18), Proc = frame.Proc };
+    }
+
+    void Cursor(Stmt s)
+    {
+        var t = s.T; int i = s.A + 1;
+        if (s.Kind == "fetch")
+        {
+            while (i < s.B && (t[i].Is("NEXT") || t[i].Is("FROM") || t[i].Is("GLOBAL"))) i++;
+            string name = t[i].V; var c = frame.Cursors[name];
+            int into = i + 1; while (into < s.B && !t[into].Is("INTO")) into++;
+            var vars = SplitCommas(t, into + 1, s.B).Select(p => t[p.a].V).ToList();
+            if (c.rows == null || c.pos >= c.rows.Count) { fetchStatus = -1; return; }
+            var row = c.rows[c.pos]; frame.Cursors[name] = (c.rows, c.pos + 1, c.a, c.b, c.t);
+            for (int k = 0; k < vars.Count && k < row.Length; k++) Assign(vars[k], row[k]);
+            fetchStatus = 0; return;
+        }
+        if (t[i].Is("GLOBAL")) i++;
+        string n = t[i].V;
+        if (!frame.Cursors.TryGetValue(n, out var cur)) throw new SqlError(16916, $"A cursor with the name '{n}' does not exist.");
+        if (s.Kind == "open")
+        {
+            var q = tr.Query(cur.t, cur.a, cur.b);
+            frame.Cursors[n] = (Run(q.Sql, q).Rows, 0, cur.a, cur.b, cur.t);
+        }
+        else if (s.Kind == "close") frame.Cursors[n] = (null, 0, cur.a, cur.b, cur.t);
+        else frame.Cursors.Remove(n);
+    }
+
+    void Backup(Stmt s)
+    {
+        var t = s.T;
+        int i = s.A; while (i < s.B && t[i].K != K.Str) i++;
+        if (i >= s.B) return;
+        string path = t[i].V.Replace('\\', '/');
+        if (File.Exists(path)) File.Delete(path);
+        Scalar("VACUUM INTO @p", ("@p", path));
+    }
+
+    // ---- EXEC ----
+    void Execute(List<Tok> t, int a, int b, Output o)
+    {
+        string retVar = null;
+        if (a + 1 < b && t[a].K == K.Var && t[a + 1].IsOp("=")) { retVar = t[a].V; a += 2; }
+        if (t[a].IsOp("("))
+        {
+            var sql = Conv.ToStr(Eval(t, a, b));
+            RunDynamic(sql, o); return;
+        }
+        string name = t[a].Last;
+        var args = new List<(string name, object value, bool output)>();
+        var outVars = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+        int pos = 0;
+        foreach (var (x, y0) in SplitCommas(t, a + 1, b))
+        {
+            int y = y0; bool isOut = false;
+            if (y - 1 > x && (t[y - 1].Is("OUTPUT") || t[y - 1].Is("OUT"))) { isOut = true; y--; }
+            string pn = "";
+            int ex = x;
+            if (t[x].K == K.Var && x + 1 < y && t[x + 1].IsOp("=")) { pn = t[x].V; ex = x + 2; }
+            object val = t[ex].Is("DEFAULT") && ex + 1 == y ? Default : Eval(t, ex, y);
+            string key = pn != "" ? pn : "#" + pos;
+            if (isOut && t[ex].K == K.Var) outVars[key] = t[ex].V;
+            args.Add((pn == "" ? "" : pn, val, isOut)); pos++;
+        }
+        if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
+        {
+            var f = new Frame();
+            foreach (var p in args.Skip(2)) f.Vars[p.name] = p.value;
+            Typed(f, args.Count > 1 ? Conv.ToStr(args[1].value) : null);
+            var keep = frame; RunBatchCore(Conv.ToStr(args[0].value) ?? "", f, o); frame = keep;
+            foreach (var kv in outVars) if (f.Vars.TryGetValue(kv.Key, out var ov)) Assign(kv.Value, ov);
+            return;
+        }
+        if (name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase) || name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase) || name.StartsWith("sp_addextendedproperty", StringComparison.OrdinalIgnoreCase)) return;
+        var outs = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
+        int st = CallProc(name, args, outs, o);
+        for (int i = 0; i < args.Count; i++)
+        {
+            string key = args[i].name != "" ? args[i].name : "#" + i;
+            if (outVars.TryGetValue(key, out var target) && outs.TryGetValue(key, out var v)) Assign(target, v);
+        }
+        if (retVar != null) Assign(retVar, (long)st);
+    }
+
+    static readonly object Default = new();
+
+    void RunDynamic(string sql, Output o)
+    {
+        var keep = frame;
+        var f = new Frame(); foreach (var tv in keep.TableVars) f.TableVars[tv.Key] = tv.Value;
+        try { RunBatchCore(sql, f, o); } finally { frame = keep; }
+    }
+
+    Frame NewFrame(Routine r, List<(object value, bool named)> positional, Dictionary<string, object> named)
+    {
+        var f = new Frame { Proc = r.Name };
+        for (int i = 0; i < r.Params.Count; i++)
+        {
+            var p = r.Params[i];
+            object v = Default;
+            if (named != null && named.TryGetValue(p.name, out var nv)) v = nv;
+            else if (i < positional.Count) v = positional[i].value;
+            if (v == Default)
+            {
+                if (p.def == null) throw new SqlError(201, $"Procedure or function '{r.Name}' expects parameter '{p.name}', which was not supplied.") { Proc = r.Name };
+                var keep = frame; frame = f; v = Eval(p.def, 0, p.def.Count); frame = keep;
+            }
+            f.Types[p.name] = p.type;
+            f.Vars[p.name] = v == null ? null : Conv.Cast(p.type, v);
+        }
+        return f;
+    }
+
+    int CallProc(string name, List<(string name, object value, bool output)> args, Dictionary<string, object> outs, Output o)
+    {
+        var r = GetRoutine(name);
+        if (r == null || r.Kind != "P") throw new SqlError(2812, $"Could not find stored procedure '{name}'.");
+        var named = args.Where(a => a.name != "").ToDictionary(a => a.name, a => a.value, StringComparer.OrdinalIgnoreCase);
+        var f = NewFrame(r, args.Where(a => a.name == "").Select(a => (a.value, false)).ToList(), named);
+        var keep = frame; bool keepNc = noCount; frame = f; o.Depth++;
+        try
+        {
+            RunStmts(r.Body, o);
+        }
+        catch (SqlError e) { if (e.Proc == "") e.Proc = r.Name; throw; }
+        finally
+        {
+            o.Depth--; frame = keep; noCount = keepNc;
+            foreach (var tv in f.TableVars.Values) f.Temps.Add(tv);
+            DropTemps(f);
+        }
+        for (int i = 0; i < args.Count; i++)
+        {
+            if (!args[i].output) continue;
+            string pn = args[i].name != "" ? args[i].name : i < r.Params.Count ? r.Params[i].name : null;
+            if (pn != null && f.Vars.TryGetValue(pn, out var v)) outs[args[i].name != "" ? args[i].name : "#" + i] = v;
+        }
+        return f.Ret == null ? 0 : (int)Conv.ToLong(f.Ret);
+    }
+
+    // A scalar user function called from SQLite.
+    object CallFunction(string name, object[] args)
+    {
+        var r = GetRoutine(name);
+        if (r == null || r.Kind != "FN") throw new SqlError(4121, $"Cannot find either column \"dbo\" or the user-defined function \"dbo.{name}\".");
+        var f = NewFrame(r, args.Select(a => (a, false)).ToList(), null);
+        var keep = frame; frame = f;
+        try { RunStmts(r.Body, new Output(new TdsWriter(), null)); }
+        finally { frame = keep; foreach (var tv in f.TableVars.Values) f.Temps.Add(tv); DropTemps(f); }
+        return f.Ret == null ? null : Conv.Cast(r.RetType, f.Ret);
+    }
+
+    // ---- CREATE PROCEDURE / FUNCTION / VIEW ----
+    Routine ParseRoutine(List<Tok> t)
+    {
+        var r = new Routine { T = t };
+        int i = 0;
+        while (t[i].Is("CREATE") || t[i].Is("ALTER") || t[i].Is("OR")) i++;
+        string what = t[i++].V.ToUpperInvariant();
+        r.Name = t[i++].Last;
+        if (what is "PROC" or "PROCEDURE")
+        {
+            int e = i; int d = 0;
+            while (e < t.Count && !(d == 0 && (t[e].Is("AS") || t[e].Is("WITH")))) { if (t[e].IsOp("(")) d++; else if (t[e].IsOp(")")) d--; e++; }
+            int pa = i, pb = e;
+            if (pb > pa && t[pa].IsOp("(") && t[pb - 1].IsOp(")")) { pa++; pb--; }
+            Params(r, t, pa, pb);
+            while (e < t.Count && !t[e].Is("AS")) e++;
+            r.Body = new Parser(t) { P = e + 1 }.Block(false);
+            return r;
+        }
+        int close = i; { int d = 0; do { if (t[close].IsOp("(")) d++; else if (t[close].IsOp(")")) d--; close++; } while (d > 0); }
+        Params(r, t, i + 1, close - 1);
+        i = close + 1;
+        if (t[i].K == K.Var && t[i + 1].Is("TABLE"))
+        {
+            r.Kind = "TF"; r.TableVar = t[i].V; r.ColsA = i + 2;
+            int d = 0, j = i + 2; do { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")")) d--; j++; } while (d > 0);
+            r.ColsB = j; i = j;
+        }
+        else if (t[i].Is("TABLE")) { r.Kind = "IF"; i++; }
+        else { r.Kind = "FN"; int te = TypeEnd(t, i, t.Count); r.RetType = TypeStr(t, i, te); i = te; }
+        if (t[i].Is("WITH")) { i++; while (i < t.Count && !t[i].Is("AS") && !t[i].Is("BEGIN") && !t[i].Is("RETURN")) i++; }
+        if (t[i].Is("AS")) i++;
+        if (r.Kind == "IF")
+        {
+            if (t[i].Is("RETURN")) i++;
+            int b = t.Count; while (b > i && t[b - 1].IsOp(";")) b--;
+            if (t[i].IsOp("(") && t[b - 1].IsOp(")")) { i++; b--; }
+            r.SelA = i; r.SelB = b; return r;
+        }
+        r.Body = new Parser(t) { P = i }.Block(false);
+        return r;
+    }
+
+    static void Params(Routine r, List<Tok> t, int a, int b)
+    {
+        foreach (var (x, y) in SplitCommas(t, a, b))
+        {
+            if (t[x].K != K.Var) continue;
+            int i = x + 1; if (t[i].Is("AS")) i++;
+            int te = TypeEnd(t, i, y);
+            var type = TypeStr(t, i, te);
+            List<Tok> def = null; bool output = false;
+            for (int j = te; j < y; j++)
+            {
+                if (t[j].IsOp("=")) { int k = j + 1; int e = k; while (e < y && !t[e].Is("OUTPUT") && !t[e].Is("OUT") && !t[e].Is("READONLY")) e++; def = t.GetRange(k, e - k); j = e - 1; }
+                else if (t[j].Is("OUTPUT") || t[j].Is("OUT")) output = true;
+            }
+            r.Params.Add((t[x].V, type, def, output));
+        }
+    }
+
+    void CreateRoutine(Stmt s)
+    {
+        var t = s.T; int i = s.A;
+        bool alter = t[i].Is("ALTER") || (t[i + 1].Is("OR") && t[i + 2].Is("ALTER"));
+        while (t[i].Is("CREATE") || t[i].Is("ALTER") || t[i].Is("OR")) i++;
+        string what = t[i].V.ToUpperInvariant(); string name = t[i + 1].Last;
+        if (what == "VIEW")
+        {
+            int j = i + 2; while (!t[j].Is("AS")) j++;
+            var q = tr.Query(t, j + 1, s.B);
+            if (alter) Exec($"DROP VIEW IF EXISTS {Translator.Quote(name)}");
+            Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
+            return;
+        }
+        if (what == "TRIGGER") return;
+        var body = string.Join(" ", t.Skip(s.A).Take(s.B - s.A).Select(x => x.ToString()));
+        var kind = what.StartsWith("PROC") ? "P" : ParseRoutine(Lexer.Lex(body)).Kind;
+        if (!alter && RoutineKind(name) != null) throw new SqlError(2714, $"There is already an object named '{name}' in the database.");
+        Scalar("INSERT OR REPLACE INTO main.__procs (name, kind, body) VALUES (@n, @k, @b)", ("@n", name), ("@k", kind), ("@b", body));
+    }
+
+    // CREATE TABLE column list in SQLite's terms: IDENTITY becomes INTEGER PRIMARY KEY AUTOINCREMENT, text compares as SQL Server does.
+    string TableBody(List<Tok> t, int a, int b, out string extra)
+    {
+        extra = "";
+        if (t[a].IsOp("(")) { a++; int d = 1, j = a; for (; j < b; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && --d == 0) break; } b = j; }
+        var items = SplitCommas(t, a, b);
+        bool ident = items.Any(p => Enumerable.Range(p.a, p.b - p.a).Any(k => t[k].Is("IDENTITY")));
+        var outCols = new List<string>();
+        foreach (var (x, y) in items)
+        {
+            var sb = new List<string>();
+            if (t[x].Is("CONSTRAINT") || t[x].Is("PRIMARY") || t[x].Is("UNIQUE") || t[x].Is("FOREIGN") || t[x].Is("CHECK") || t[x].Is("INDEX"))
+            {
+                int k = x; if (t[k].Is("CONSTRAINT")) k += 2;
+                if (t[k].Is("CHECK") || t[k].Is("INDEX")) continue;
+                bool pk = t[k].Is("PRIMARY");
+                for (; k < y; k++)
+                {
+                    if (t[k].Is("CLUSTERED") || t[k].Is("NONCLUSTERED")) continue;
+                    if (t[k].Is("WITH") || (t[k].Is("ON") && k + 1 < y && (t[k + 1].Is("PRIMARY") || t[k + 1].K == K.QId))) break;
+                    if (pk && ident && t[k].Is("PRIMARY")) { sb.Add("UNIQUE"); k++; continue; }
+                    sb.Add(t[k].K == K.QId ? Translator.Quote(t[k].V) : t[k].K == K.Name ? Translator.Quote(t[k].Last) : t[k].ToString());
+                }
+                outCols.Add(string.Join(" ", sb)); continue;
+            }
+            string col = Translator.Quote(t[x].K == K.Name ? t[x].Last : t[x].V);
+            if (x + 1 < y && t[x + 1].Is("AS"))
+            {
+                var q = new Translated();
+                outCols.Add($"{col} AS ({tr.Expr(t, x + 2, y, q)})"); continue;
+            }
+            int te = TypeEnd(t, x + 1, y);
+            string type = TypeStr(t, x + 1, te);
+            bool isId = false;
+            var rest = new List<string>();
+            for (int k = te; k < y; k++)
+            {
+                var w = t[k];
+                if (w.Is("IDENTITY")) { isId = true; if (k + 1 < y && t[k + 1].IsOp("(")) k = TypeEnd(t, k, y) - 1; continue; }
+                if (w.Is("CONSTRAINT")) { k++; continue; }
+                if (w.Is("CLUSTERED") || w.Is("NONCLUSTERED") || w.Is("ROWGUIDCOL") || w.Is("SPARSE")) continue;
+                if (w.Is("COLLATE")) { k++; continue; }
+                if (w.Is("PRIMARY")) { k++; if (!isId) rest.Add("PRIMARY KEY"); continue; }
+                if (w.Is("CHECK")) { k = TypeEnd(t, k, y) - 1; continue; }
+                if (w.Is("DEFAULT"))
+                {
+                    int e = k + 1;
+                    if (t[e].IsOp("(")) e = Close(t, e);
+                    else if (t[e].IsOp("-") || t[e].IsOp("+")) e += 2;
+                    else { e++; if (e < y && t[e].IsOp("(")) e = Close(t, e); }
+                    var q = new Translated();
+                    rest.Add($"DEFAULT ({tr.Expr(t, k + 1, e, q)})"); k = e - 1; continue;
+                }
+                if (w.Is("REFERENCES")) { rest.Add("REFERENCES"); rest.Add(Translator.Quote(t[k + 1].Last)); k++; continue; }
+                rest.Add(w.K == K.QId ? Translator.Quote(w.V) : w.ToString());
+            }
+            var (bn, _, _) = Conv.ParseType(type);
+            if (isId) outCols.Add($"{col} INTEGER PRIMARY KEY AUTOINCREMENT {string.Join(" ", rest.Where(r => r != "NOT" && r != "NULL"))}");
+            else outCols.Add($"{col} {type}{(Conv.IsCharType(bn) ? " COLLATE TSQL" : "")} {string.Join(" ", rest)}");
+        }
+        return "(" + string.Join(", ", outCols) + ")";
+    }
+    static int Close(List<Tok> t, int open) { int d = 0, j = open; do { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")")) d--; j++; } while (d > 0 && j < t.Count); return j; }
+
+    // ---- plain statements: DDL and queries ----
+    void Sql(Stmt s, Output o)
+    {
+        var t = s.T; int a = s.A, b = s.B;
+        var first = t[a];
+        if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
+        {
+            var name = Translator.NameText(t[a + 2]); var nm = t[a + 2].Last;
+            bool temp = nm.StartsWith("#");
+            Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b, out _)}");
+            if (temp && frame.Proc != "") frame.Temps.Add(nm);
+            return;
+        }
+        if (first.Is("CREATE") && (t[a + 1].Is("INDEX") || t[a + 1].Is("UNIQUE") || t[a + 1].Is("CLUSTERED") || t[a + 1].Is("NONCLUSTERED")))
+        {
+            var parts = new List<string>(); int k = a;
+            for (; k < b; k++)
+            {
+                if (t[k].Is("CLUSTERED") || t[k].Is("NONCLUSTERED")) continue;
+                if (t[k].Is("INCLUDE") || t[k].Is("WITH") || (t[k].Is("ON") && parts.Contains(")"))) break;
+                parts.Add(t[k].K == K.QId ? Translator.Quote(t[k].V) : t[k].K == K.Name ? Translator.Quote(t[k].Last) : t[k].ToString());
+            }
+            Exec(string.Join(" ", parts).Replace("CREATE", "CREATE").Replace("INDEX", "INDEX IF NOT EXISTS", StringComparison.OrdinalIgnoreCase));
+            return;
+        }
+        if (first.Is("DROP"))
+        {
+            string what = t[a + 1].V.ToUpperInvariant();
+            int k = a + 2; bool ifExists = false;
+            if (t[k].Is("IF")) { ifExists = true; k += 2; }
+            foreach (var (x, _) in SplitCommas(t, k, b))
+            {
+                string nm = t[x].Last;
+                if (what is "PROC" or "PROCEDURE" or "FUNCTION" or "TRIGGER")
+                {
+                    if (RoutineKind(nm) == null && !ifExists) throw new SqlError(3701, $"Cannot drop the procedure '{nm}', because it does not exist or you do not have permission.");
+                    Scalar("DELETE FROM main.__procs WHERE name = @n", ("@n", nm));
+                }
+                else if (what == "INDEX") Exec($"DROP INDEX IF EXISTS {Translator.Quote(nm)}");
+                else
+                {
+                    if (nm.StartsWith("#")) ifExists = true;
+                    try { Exec($"DROP {what} {(ifExists ? "IF EXISTS " : "")}{(nm.StartsWith("#") ? "temp." : "")}{Translator.Quote(nm)}"); }
+                    catch (SqliteException e) { throw Map(e, "DROP " + nm); }
+                }
+            }
+            return;
+        }
+        if (first.Is("ALTER") && t[a + 1].Is("TABLE"))
+        {
+            string nm = Translator.Quote(t[a + 2].Last);
+            int k = a + 3;
+            if (t[k].Is("ADD") && !(t[k + 1].Is("CONSTRAINT") || t[k + 1].Is("PRIMARY") || t[k + 1].Is("FOREIGN") || t[k + 1].Is("UNIQUE") || t[k + 1].Is("CHECK") || t[k + 1].Is("DEFAULT")))
+            {
+                foreach (var (x, y) in SplitCommas(t, k + 1, b))
+                {
+                    var body = TableBody(t, x, y, out _);
+                    Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
+                }
+            }
+            else if (t[k].Is("DROP") && t[k + 1].Is("COLUMN")) foreach (var (x, _) in SplitCommas(t, k + 2, b)) Exec($"ALTER TABLE {nm} DROP COLUMN {Translator.Quote(t[x].Last)}");
+            return;
+        }
+        if (first.Is("TRUNCATE")) { var q0 = new Translated(); Run($"DELETE FROM {tr.Expr(t, a + 2, b, q0)}", q0, false); return; }
+        if (first.Is("INSERT"))
+        {
+            int k = a + 1; if (t[k].Is("INTO")) k++;
+            int ex = k; while (ex < b && !t[ex].Is("EXEC") && !t[ex].Is("EXECUTE")) { if (t[ex].IsOp("(")) ex = Close(t, ex) - 1; ex++; }
+            if (ex < b)
+            {
+                var cap = new Output(new TdsWriter(), null) { Capture = new() };
+                Execute(t, ex + 1, b, cap);
+                var target = tr.Expr(t, k, ex, new Translated());
+                foreach (var row in cap.Capture)
+                {
+                    var q1 = new Translated();
+                    for (int c = 0; c < row.Length; c++) { q1.Vars.Add("@__c" + c); frame.Vars["@__c" + c] = row[c]; }
+                    Run($"INSERT INTO {target} VALUES ({string.Join(", ", Enumerable.Range(0, row.Length).Select(c => "@__c" + c))})", q1, false);
+                }
+                rowCount = cap.Capture.Count;
+                if (!noCount) o.Done(rowCount, true);
+                return;
+            }
+        }
+        var q = tr.Query(t, a, b);
+        string sql = q.Sql;
+        if (first.Is("INSERT") && !t[a + 1].Is("INTO")) sql = "INSERT INTO" + sql[6..];
+        if (first.Is("DELETE") && !t[a + 1].Is("FROM")) sql = "DELETE FROM" + sql[6..];
+        if (q.Into != null)
+        {
+            bool temp = q.Into.StartsWith("#"); string nm = Translator.Quote(q.Into.Split('.')[^1]);
+            var probe = Run($"SELECT * FROM ({sql}) LIMIT 0", q);
+            var colsDef = probe.Names.Select((n, i) => Translator.Quote(n) + " " + (probe.Decls[i] ?? "")).ToList();
+            Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {nm} ({string.Join(", ", colsDef)})");
+            if (temp && frame.Proc != "") frame.Temps.Add(q.Into);
+            var r0 = Run($"INSERT INTO {nm} {sql}", q, false);
+            rowCount = r0.Affected;
+            if (!noCount) o.Done(rowCount, true);
+            return;
+        }
+        var r = Run(sql, q);
+        if (q.Assign.Count > 0)
+        {
+            foreach (var row in r.Rows) for (int i = 0; i < q.Assign.Count && i < row.Length; i++) Assign(q.Assign[i], row[i]);
+            rowCount = r.Rows.Count;
+            return;
+        }
+        if (r.Names.Count > 0)
+        {
+            rowCount = r.Rows.Count;
+            o.Result(Conv.Columns(r.Names, r.Decls, r.Rows), r.Rows, !noCount);
+        }
+        else
+        {
+            rowCount = Math.Max(0, r.Affected);
+            if (!noCount && (first.Is("INSERT") || first.Is("UPDATE") || first.Is("DELETE") || first.Is("MERGE"))) o.Done(rowCount, true);
+        }
+    }
+
+    // ---- SQLite functions with T-SQL's meaning ----
+    void Register()
+    {
+        cn.CreateCollation("TSQL", (x, y) => string.Compare(x.TrimEnd(' '), y.TrimEnd(' '), StringComparison.OrdinalIgnoreCase));
+        void F(string name, Func<object[], object> f, bool det = true) => cn.CreateFunction(name, (object[] a) => f(a.Select(v => v is DBNull ? null : v).ToArray()), det);
+        object S(object v, Func<string, object> f) => v == null ? null : f(Conv.ToStr(v));
+        F("tsql_add", a => Conv.Add(a[0], a[1]));
+        F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
+        F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
+        F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
+        F("tsql_getdate", a => Conv.DateStr(DateTime.Now), false);
+        F("tsql_getutcdate", a => Conv.DateStr(DateTime.UtcNow), false);
+        F("tsql_charindex", a => a[0] == null || a[1] == null ? null : (long)(Conv.ToStr(a[1]).IndexOf(Conv.ToStr(a[0]), Math.Max(0, a.Length > 2 ? (int)Conv.ToLong(a[2]) - 1 : 0), StringComparison.OrdinalIgnoreCase) + 1));
+        F("tsql_patindex", a => a[0] == null || a[1] == null ? null : (long)(System.Text.RegularExpressions.Regex.Match(Conv.ToStr(a[1]), LikeRegex(Conv.ToStr(a[0])), System.Text.RegularExpressions.RegexOptions.IgnoreCase) is var m && m.Success ? m.Index + 1 : 0));
+        F("tsql_left", a => S(a[0], s => s[..Math.Clamp((int)Conv.ToLong(a[1]), 0, s.Length)]));
+        F("tsql_right", a => S(a[0], s => s[(s.Length - Math.Clamp((int)Conv.ToLong(a[1]), 0, s.Length))..]));
+        F("tsql_upper", a => S(a[0], s => s.ToUpperInvariant()));
+        F("tsql_lower", a => S(a[0], s => s.ToLowerInvariant()));
+        F("tsql_space", a => new string(' ', (int)Conv.ToLong(a[0])));
+        F("tsql_replicate", a => S(a[0], s => string.Concat(Enumerable.Repeat(s, Math.Max(0, (int)Conv.ToLong(a[1]))))));
+        F("tsql_reverse", a => S(a[0], s => new string(s.Reverse().ToArray())));
+        F("tsql_str", a => a[0] == null ? null : Conv.ToDouble(a[0]).ToString("F" + (a.Length > 2 ? Conv.ToLong(a[2]) : 0), System.Globalization.CultureInfo.InvariantCulture).PadLeft(a.Length > 1 ? (int)Conv.ToLong(a[1]) : 10));
+        F("tsql_stuff", a => S(a[0], s => { int st = (int)Conv.ToLong(a[1]) - 1, n = (int)Conv.ToLong(a[2]); if (st < 0 || st > s.Length) return null; return s[..st] + (Conv.ToStr(a[3]) ?? "") + s[Math.Min(s.Length, st + n)..]; }));
+        F("tsql_year", a => a[0] == null ? null : (long)Conv.ToDate(a[0]).Year);
+        F("tsql_month", a => a[0] == null ? null : (long)Conv.ToDate(a[0]).Month);
+        F("tsql_day", a => a[0] == null ? null : (long)Conv.ToDate(a[0]).Day);
+        F("tsql_newid", a => Guid.NewGuid().ToString().ToUpperInvariant(), false);
+        F("tsql_isnumeric", a => a[0] != null && Conv.TryNum(a[0], out _) && !(a[0] is string s && (s.Trim() == "" || s.Trim().ToLower() is "true" or "false")) ? 1L : 0L);
+        F("tsql_isdate", a => a[0] is string s && Conv.TryDate(s, out _) ? 1L : 0L);
+        F("tsql_round", a =>
+        {
+            if (a[0] == null) return null;
+            int n = (int)Conv.ToLong(a[1]); double x = Conv.ToDouble(a[0]);
+            bool trunc = a.Length > 2 && a[2] != null && Conv.ToLong(a[2]) != 0;
+            double p = Math.Pow(10, n);
+            double r = trunc ? Math.Truncate(x * p) / p : Math.Round(x * p, MidpointRounding.AwayFromZero) / p;
+            return a[0] is long ? (long)r : r;
+        });
+        F("tsql_ceiling", a => a[0] == null ? null : (long)Math.Ceiling(Conv.ToDouble(a[0])));
+        F("tsql_floor", a => a[0] == null ? null : (long)Math.Floor(Conv.ToDouble(a[0])));
+        F("tsql_power", a => a[0] == null ? null : Math.Pow(Conv.ToDouble(a[0]), Conv.ToDouble(a[1])) is var p && a[0] is long && p == Math.Floor(p) ? (long)p : p);
+        F("tsql_sqrt", a => a[0] == null ? null : Math.Sqrt(Conv.ToDouble(a[0])));
+        F("tsql_square", a => a[0] == null ? null : Conv.ToDouble(a[0]) * Conv.ToDouble(a[0]));
+        F("tsql_sign", a => a[0] == null ? null : (long)Math.Sign(Conv.ToDouble(a[0])));
+        F("tsql_dbname", a => DbName, false);
+        F("tsql_user", a => User, false);
+        F("tsql_host", a => Environment.MachineName, false);
+        F("tsql_app", a => "", false);
+        F("tsql_quotename", a => S(a[0], s => "[" + s.Replace("]", "]]") + "]"));
+        F("tsql_concat", a => string.Concat(a.Select(v => Conv.ToStr(v) ?? "")));
+        F("tsql_format", a => a[0] == null ? null : Conv.IsNum(a[0]) ? Conv.ToDouble(a[0]).ToString(Conv.ToStr(a[1]), System.Globalization.CultureInfo.InvariantCulture) : Conv.ToDate(a[0]).ToString(Conv.ToStr(a[1]), System.Globalization.CultureInfo.InvariantCulture));
+        F("tsql_eomonth", a => { var d = Conv.ToDate(a[0]); return Conv.DateStr(new DateTime(d.Year, d.Month, DateTime.DaysInMonth(d.Year, d.Month))); });
+        F("tsql_error_message", a => lastError?.Message, false);
+        F("tsql_error_number", a => (long?)lastError?.Number, false);
+        F("tsql_error_severity", a => (long?)lastError?.Severity, false);
+        F("tsql_error_state", a => lastError == null ? null : 1L, false);
+        F("tsql_error_line", a => (long?)lastError?.Line, false);
+        F("tsql_error_procedure", a => lastError?.Proc, false);
+        F("tsql_object_id", a => S(a[0], s => ObjectId(s)), false);
+        F("tsql_ident_current", a => S(a[0], s => Scalar("SELECT seq FROM sqlite_sequence WHERE name = @n", ("@n", s.Split('.')[^1].Trim('[', ']')))), false);
+        F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar($"SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);
+        F("tsql_udf", a => CallFunction((string)a[0], a.Skip(1).ToArray()), false);
+        F("tsql_dateadd", a => a[2] == null || a[1] == null ? null : Conv.DateStr(DateAdd((string)a[0], Conv.ToDouble(a[1]), Conv.ToDate(a[2]))));
+        F("tsql_datediff", a => a[1] == null || a[2] == null ? null : DateDiff((string)a[0], Conv.ToDate(a[1]), Conv.ToDate(a[2])));
+        F("tsql_datepart", a => a[1] == null ? null : DatePart((string)a[0], Conv.ToDate(a[1])));
+        F("tsql_datename", a => a[1] == null ? null : ((string)a[0]).ToLowerInvariant() is "month" or "mm" or "m" ? Conv.ToDate(a[1]).ToString("MMMM", System.Globalization.CultureInfo.InvariantCulture) : ((string)a[0]).ToLowerInvariant() is "weekday" or "dw" ? Conv.ToDate(a[1]).DayOfWeek.ToString() : Conv.ToStr(DatePart((string)a[0], Conv.ToDate(a[1]))));
+    }
+
+    object ObjectId(string s)
+    {
+        var n = s.Split('.')[^1].Trim('[', ']');
+        if (n.StartsWith("#")) return Scalar("SELECT rowid FROM sqlite_temp_master WHERE name = @n AND type = 'table'", ("@n", n));
+        return Scalar("SELECT id FROM sysobjects WHERE name = @n COLLATE NOCASE", ("@n", n));
+    }
+
+    static string LikeRegex(string p) => System.Text.RegularExpressions.Regex.Escape(p.Trim('%')).Replace("_", ".").Replace("%", ".*").Replace(@"\[", "[");
+
+    static string Part(string p) => p.ToLowerInvariant() switch
+    {
+        "yy" or "yyyy" or "year" => "year", "qq" or "q" or "quarter" => "quarter", "mm" or "m" or "month" => "month", "dy" or "y" or "dayofyear" => "dayofyear",
+        "dd" or "d" or "day" => "day", "wk" or "ww" or "week" => "week", "dw" or "w" or "weekday" => "weekday", "hh" or "hour" => "hour",
+        "mi" or "n" or "minute" => "minute", "ss" or "s" or "second" => "second", "ms" or "millisecond" => "millisecond", var x => x
+    };
+    static DateTime DateAdd(string p, double n, DateTime d) => Part(p) switch
+    {
+        "year" => d.AddYears((int)n), "quarter" => d.AddMonths(3 * (int)n), "month" => d.AddMonths((int)n), "week" => d.AddDays(7 * (int)n),
+        "hour" => d.AddHours((int)n), "minute" => d.AddMinutes((int)n), "second" => d.AddSeconds((int)n), "millisecond" => d.AddMilliseconds((int)n),
+        _ => d.AddDays((int)n)
+    };
+    static object DateDiff(string p, DateTime a, DateTime b) => Part(p) switch
+    {
+        "year" => (long)(b.Year - a.Year), "quarter" => (long)((b.Year - a.Year) * 4 + (b.Month - 1) / 3 - (a.Month - 1) / 3), "month" => (long)((b.Year - a.Year) * 12 + b.Month - a.Month),
+        "week" => (long)Math.Floor((b.Date.AddDays(-(int)b.DayOfWeek) - a.Date.AddDays(-(int)a.DayOfWeek)).TotalDays / 7),
+        "hour" => (long)(Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour,
+        "minute" => (long)(Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute,
+        "second" => (long)(Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond,
+        "millisecond" => (long)(b - a).TotalMilliseconds,
+        _ => (long)(b.Date - a.Date).TotalDays
+    };
+    static long Trunc(DateTime d, long unit) => d.Ticks / unit * unit;
+    static object DatePart(string p, DateTime d) => Part(p) switch
+    {
+        "year" => (long)d.Year, "quarter" => (long)((d.Month - 1) / 3 + 1), "month" => (long)d.Month, "dayofyear" => (long)d.DayOfYear, "day" => (long)d.Day,
+        "week" => (long)System.Globalization.CultureInfo.InvariantCulture.Calendar.GetWeekOfYear(d, System.Globalization.CalendarWeekRule.FirstDay, DayOfWeek.Sunday),
+        "weekday" => (long)d.DayOfWeek + 1, "hour" => (long)d.Hour, "minute" => (long)d.Minute, "second" => (long)d.Second, "millisecond" => (long)d.Millisecond, _ => null
+    };
+}
+
+// Splits T-SQL into statements (T-SQL needs no semicolons: a statement ends where the next one starts).
+class Parser
+{
+    readonly List<Tok> t; public int P;
+    public Parser(List<Tok> ts) { t = ts; }
+
+    static readonly HashSet<string> Starters = new(StringComparer.OrdinalIgnoreCase) {
+        "SELECT","INSERT","UPDATE","DELETE","DECLARE","SET","IF","ELSE","WHILE","BEGIN","END","RETURN","EXEC","EXECUTE","CREATE","DROP","ALTER","PRINT",
+        "TRUNCATE","WITH","USE","BREAK","CONTINUE","GOTO","RAISERROR","THROW","COMMIT","ROLLBACK","SAVE","MERGE","OPEN","FETCH","CLOSE","DEALLOCATE",
+        "GRANT","DENY","REVOKE","BACKUP","RESTORE","WAITFOR" };
+
+    public List<Stmt> Block(bool batch)
+    {
+        var r = new List<Stmt>();
+        bool firstStmt = batch;
+        while (P < t.Count)
+        {
+            if (t[P].IsOp(";")) { P++; continue; }
+            if (t[P].Is("END") && !batch) break;
+            if (firstStmt && t[P].K is K.Word or K.Name or K.QId && !Starters.Contains(t[P].V))
+            {
+                int e = End(P, "EXEC");
+                r.Add(new Stmt { Kind = "procname", A = P, B = e, T = t }); P = e; firstStmt = false; continue;
+            }
+            firstStmt = false;
+            r.Add(Statement());
+        }
+        return r;
+    }
+
+    Stmt Statement()
+    {
+        while (P < t.Count && t[P].IsOp(";")) P++;
+        var s = new Stmt { T = t, A = P };
+        var w = t[P];
+        string k = w.K == K.Word ? w.V.ToUpperInvariant() : "";
+        switch (k)
+        {
+            case "BEGIN":
+                if (P + 1 < t.Count && (t[P + 1].Is("TRAN") || t[P + 1].Is("TRANSACTION")))
+                {
+                    s.Kind = "begintran"; P += 2;
+                    if (P < t.Count && (t[P].K == K.Word && !Starters.Contains(t[P].V) || t[P].K == K.Var)) P++;
+                    s.B = P; return s;
+                }
+                if (P + 1 < t.Count && t[P + 1].Is("TRY"))
+                {
+                    P += 2; s.Kind = "try"; s.Body = Block(false); P += 2; // END TRY
+                    P += 2; s.Else = new Stmt { Kind = "block", T = t, Body = Block(false) }; P += 2; // BEGIN CATCH .. END CATCH
+                    s.B = P; return s;
+                }
+                P++; s.Kind = "block"; s.Body = Block(false);
+                if (P < t.Count) P++;
+                s.B = P; return s;
+            case "IF":
+            case "WHILE":
+                s.Kind = k.ToLowerInvariant(); s.CondA = P + 1; s.CondB = CondEnd(P + 1); P = s.CondB;
+                s.Then = Statement();
+                while (P < t.Count && t[P].IsOp(";")) P++;
+                if (k == "IF" && P < t.Count && t[P].Is("ELSE")) { P++; s.Else = Statement(); }
+                s.B = P; return s;
+            case "CREATE":
+            case "ALTER":
+                {
+                    int i = P + 1; if (t[i].Is("OR")) i += 2;
+                    if (t[i].Is("PROC") || t[i].Is("PROCEDURE") || t[i].Is("FUNCTION") || t[i].Is("VIEW") || t[i].Is("TRIGGER"))
+                    {
+                        s.Kind = "routine"; int e = t.Count; while (e > P && t[e - 1].IsOp(";")) e--; s.B = e; P = t.Count; return s;
+                    }
+                    break;
+                }
+            case "COMMIT": case "ROLLBACK": case "SAVE":
+                s.Kind = k.ToLowerInvariant(); P++;
+                if (P < t.Count && (t[P].Is("TRAN") || t[P].Is("TRANSACTION") || t[P].Is("WORK"))) P++;
+                if (P < t.Count && (t[P].K == K.Word && !Starters.Contains(t[P].V) || t[P].K == K.Var)) P++;
+                s.B = P; return s;
+            case "BREAK": case "CONTINUE": s.Kind = k.ToLowerInvariant(); s.B = ++P; return s;
+            case "RETURN":
+                s.Kind = "return";
+                s.B = P + 1 < t.Count && !(t[P + 1].K == K.Word && Starters.Contains(t[P + 1].V) && !t[P + 1].Is("SELECT")) && !t[P + 1].IsOp(";") ? End(P, "RETURN") : P + 1;
+                P = s.B; return s;
+        }
+        s.Kind = k.ToLowerInvariant();
+        s.B = End(P, k); P = s.B;
+        return s;
+    }
+
+    int CondEnd(int i)
+    {
+        int d = 0, cd = 0;
+        for (; i < t.Count; i++)
+        {
+            var x = t[i];
+            if (x.IsOp("(")) d++; else if (x.IsOp(")")) d--;
+            else if (x.Is("CASE")) cd++;
+            else if (x.Is("END") && cd > 0) cd--;
+            else if (d == 0 && cd == 0 && x.K == K.Word && Starters.Contains(x.V)) return i;
+        }
+        return i;
+    }
+
+    int End(int p, string first)
+    {
+        int d = 0, cd = 0; bool sawSet = false, sawSel = false;
+        for (int j = p + 1; j < t.Count; j++)
+        {
+            var x = t[j];
+            if (x.IsOp("(")) { d++; continue; }
+            if (x.IsOp(")")) { d--; continue; }
+            if (x.Is("CASE")) { cd++; continue; }
+            if (x.Is("END") && cd > 0) { cd--; continue; }
+            if (d > 0 || cd > 0) continue;
+            if (x.IsOp(";")) return j;
+            if (x.Is("VALUES")) sawSel = true;
+            if (x.K != K.Word || !Starters.Contains(x.V)) continue;
+            var prev = t[j - 1];
+            string v = x.V.ToUpperInvariant();
+            if (v == "SELECT")
+            {
+                if (prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT") || prev.Is("FOR")) continue;
+                if ((first == "INSERT" || first == "WITH") && !sawSel) { sawSel = true; continue; }
+            }
+            else if (v == "SET" && first == "UPDATE" && !sawSet) { sawSet = true; continue; }
+            else if ((v == "EXEC" || v == "EXECUTE") && first == "INSERT" && !sawSel) { sawSel = true; continue; }
+            else if (v == "WITH" && j + 1 < t.Count && (t[j + 1].IsOp("(") || t[j + 1].Is("TIES") || t[j + 1].Is("NOWAIT") || t[j + 1].Is("LOG") || t[j + 1].Is("SETERROR") || t[j + 1].Is("RECOMPILE"))) continue;
+            else if ((v == "DELETE" || v == "UPDATE") && prev.Is("ON")) continue;
+            else if (v == "IF" && (prev.Is("TABLE") || prev.Is("VIEW") || prev.Is("PROCEDURE") || prev.Is("PROC") || prev.Is("FUNCTION") || prev.Is("INDEX"))) continue;
+            else if (first is "GRANT" or "DENY" or "REVOKE" && (prev.Is("GRANT") || prev.Is("DENY") || prev.Is("REVOKE") || prev.IsOp(","))) continue;
+            else if (v == "SET" && first == "MERGE") continue;
+            else if ((v == "UPDATE" || v == "DELETE" || v == "INSERT") && first == "MERGE") continue;
+            return j;
+        }
+        return t.Count;
+    }
+}

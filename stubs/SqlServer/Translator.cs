@@ -1,0 +1,355 @@
+// Stands in for SQL Server: reads T-SQL into tokens and rewrites expressions and queries into SQLite's dialect.
+using System.Text;
+
+namespace SqlServer;
+
+enum K { Word, QId, Str, Num, Var, Op, Blob, Name }
+
+class Tok
+{
+    public K K; public string V = ""; public List<Tok> Parts;
+    public int Line;
+    public bool Is(string w) => (K == K.Word) && string.Equals(V, w, StringComparison.OrdinalIgnoreCase);
+    public bool IsOp(string o) => K == K.Op && V == o;
+    public string Last => Parts != null ? Parts[^1].V : V;
+    public override string ToString() => K switch
+    {
+        K.Str => "'" + V.Replace("'", "''") + "'",
+        K.QId => "[" + V + "]",
+        K.Name => string.Join(".", Parts.Select(p => p.ToString())),
+        _ => V
+    };
+}
+
+static class Lexer
+{
+    public static List<Tok> Lex(string s)
+    {
+        var r = new List<Tok>(); int i = 0, n = s.Length, line = 1;
+        while (i < n)
+        {
+            char c = s[i];
+            if (c == '\n') { line++; i++; continue; }
+            if (char.IsWhiteSpace(c)) { i++; continue; }
+            if (c == '-' && i + 1 < n && s[i + 1] == '-') { while (i < n && s[i] != '\n') i++; continue; }
+            if (c == '/' && i + 1 < n && s[i + 1] == '*')
+            {
+                int depth = 0;
+                while (i < n)
+                {
+                    if (s[i] == '/' && i + 1 < n && s[i + 1] == '*') { depth++; i += 2; }
+                    else if (s[i] == '*' && i + 1 < n && s[i + 1] == '/') { depth--; i += 2; if (depth == 0) break; }
+                    else { if (s[i] == '\n') line++; i++; }
+                }
+                continue;
+            }
+            var t = new Tok { Line = line };
+            if (c == '\'' || ((c == 'N' || c == 'n') && i + 1 < n && s[i + 1] == '\''))
+            {
+                if (c != '\'') i++;
+                var sb = new StringBuilder(); i++;
+                while (i < n) { if (s[i] == '\'') { if (i + 1 < n && s[i + 1] == '\'') { sb.Append('\''); i += 2; continue; } i++; break; } if (s[i] == '\n') line++; sb.Append(s[i++]); }
+                t.K = K.Str; t.V = sb.ToString();
+            }
+            else if (c == '[' || c == '"')
+            {
+                char e = c == '[' ? ']' : '"'; var sb = new StringBuilder(); i++;
+                while (i < n) { if (s[i] == e) { if (i + 1 < n && s[i + 1] == e) { sb.Append(e); i += 2; continue; } i++; break; } sb.Append(s[i++]); }
+                t.K = K.QId; t.V = sb.ToString();
+            }
+            else if (c == '0' && i + 1 < n && (s[i + 1] == 'x' || s[i + 1] == 'X'))
+            {
+                int st = i += 2; while (i < n && Uri.IsHexDigit(s[i])) i++;
+                t.K = K.Blob; t.V = s[st..i];
+            }
+            else if (char.IsDigit(c) || (c == '.' && i + 1 < n && char.IsDigit(s[i + 1])))
+            {
+                int st = i; while (i < n && (char.IsDigit(s[i]) || s[i] == '.')) i++;
+                if (i < n && (s[i] == 'e' || s[i] == 'E') && i + 1 < n && (char.IsDigit(s[i + 1]) || ((s[i + 1] == '-' || s[i + 1] == '+') && i + 2 < n && char.IsDigit(s[i + 2])))) { i += 2; while (i < n && char.IsDigit(s[i])) i++; }
+                t.K = K.Num; t.V = s[st..i];
+            }
+            else if (c == '@' || c == '#' || c == '_' || char.IsLetter(c))
+            {
+                int st = i++; while (i < n && (char.IsLetterOrDigit(s[i]) || s[i] is '_' or '#' or '$' or '@')) i++;
+                t.K = c == '@' ? K.Var : K.Word; t.V = s[st..i];
+            }
+            else
+            {
+                string two = i + 1 < n ? s.Substring(i, 2) : "";
+                if (two is "<=" or ">=" or "<>" or "!=" or "!<" or "!>" or "+=" or "-=" or "*=" or "/=") { t.V = two; i += 2; }
+                else { t.V = c.ToString(); i++; }
+                t.K = K.Op;
+            }
+            r.Add(t);
+        }
+        return MergeNames(r);
+    }
+
+    // a.b.c, a..c and t.* become one Name token.
+    static List<Tok> MergeNames(List<Tok> ts)
+    {
+        var r = new List<Tok>();
+        for (int i = 0; i < ts.Count; i++)
+        {
+            var t = ts[i];
+            if ((t.K == K.Word || t.K == K.QId) && i + 1 < ts.Count && ts[i + 1].IsOp("."))
+            {
+                var parts = new List<Tok> { t };
+                while (i + 1 < ts.Count && ts[i + 1].IsOp("."))
+                {
+                    i++;
+                    if (i + 1 < ts.Count && (ts[i + 1].K == K.Word || ts[i + 1].K == K.QId || ts[i + 1].IsOp("*"))) { parts.Add(ts[++i]); }
+                    else if (i + 1 < ts.Count && ts[i + 1].IsOp(".")) parts.Add(new Tok { K = K.Word, V = "" });
+                }
+                r.Add(new Tok { K = K.Name, Parts = parts, V = string.Join(".", parts.Select(p => p.V)), Line = t.Line });
+            }
+            else r.Add(t);
+        }
+        return r;
+    }
+}
+
+class Node
+{
+    public Tok T; public List<Node> Kids; public bool Case;
+    public bool Group => Kids != null && !Case;
+}
+
+// What a query rewrite found besides the SQL: assignment targets, a SELECT ... INTO table.
+class Translated
+{
+    public string Sql = "";
+    public List<string> Assign = new();
+    public string Into;
+    public HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
+}
+
+class Translator
+{
+    readonly Engine eng;
+    Translated cur;
+    public Translator(Engine e) { eng = e; }
+
+    static readonly HashSet<string> Keywords = new(StringComparer.OrdinalIgnoreCase) {
+        "SELECT","FROM","WHERE","AND","OR","NOT","ON","AS","JOIN","INNER","LEFT","RIGHT","FULL","OUTER","CROSS","WHEN","THEN","ELSE","END","CASE",
+        "IN","IS","LIKE","BETWEEN","ORDER","GROUP","BY","HAVING","SET","VALUES","INTO","UNION","ALL","DISTINCT","ASC","DESC","LIMIT","INSERT","UPDATE",
+        "DELETE","EXISTS","TOP","WITH","OVER","PARTITION","ESCAPE","EXCEPT","INTERSECT","RETURN","DEFAULT","PRIMARY","KEY","REFERENCES","CHECK","UNIQUE",
+        "CONSTRAINT","FOREIGN","CREATE","TABLE","VIEW","INDEX","DROP","ALTER","ADD","COLUMN","ROWS","RANGE","UNBOUNDED","PRECEDING","FOLLOWING","CURRENT","ROW","COLLATE","OFFSET","FETCH","NEXT","ONLY","PERCENT","TIES" };
+    static readonly HashSet<string> Hints = new(StringComparer.OrdinalIgnoreCase) { "NOLOCK", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "READPAST", "TABLOCK", "TABLOCKX", "READUNCOMMITTED", "READCOMMITTED", "XLOCK", "PAGLOCK", "NOWAIT", "SERIALIZABLE", "REPEATABLEREAD", "INDEX", "NOEXPAND", "FORCESEEK" };
+    static readonly Dictionary<string, string> Funcs = new(StringComparer.OrdinalIgnoreCase) {
+        ["isnull"] = "ifnull", ["len"] = "tsql_len", ["datalength"] = "tsql_datalength", ["getdate"] = "tsql_getdate", ["sysdatetime"] = "tsql_getdate",
+        ["getutcdate"] = "tsql_getutcdate", ["charindex"] = "tsql_charindex", ["patindex"] = "tsql_patindex", ["substring"] = "substr", ["left"] = "tsql_left", ["right"] = "tsql_right",
+        ["upper"] = "tsql_upper", ["lower"] = "tsql_lower", ["nchar"] = "char", ["char"] = "char", ["ascii"] = "unicode", ["space"] = "tsql_space",
+        ["replicate"] = "tsql_replicate", ["str"] = "tsql_str", ["stuff"] = "tsql_stuff", ["reverse"] = "tsql_reverse", ["year"] = "tsql_year", ["month"] = "tsql_month",
+        ["day"] = "tsql_day", ["newid"] = "tsql_newid", ["isnumeric"] = "tsql_isnumeric", ["isdate"] = "tsql_isdate", ["round"] = "tsql_round", ["ceiling"] = "tsql_ceiling",
+        ["floor"] = "tsql_floor", ["power"] = "tsql_power", ["sqrt"] = "tsql_sqrt", ["sign"] = "tsql_sign", ["db_name"] = "tsql_dbname", ["object_id"] = "tsql_object_id",
+        ["user_name"] = "tsql_user", ["suser_sname"] = "tsql_user", ["suser_name"] = "tsql_user", ["host_name"] = "tsql_host", ["app_name"] = "tsql_app",
+        ["scope_identity"] = "last_insert_rowid", ["ident_current"] = "tsql_ident_current", ["concat"] = "tsql_concat", ["count_big"] = "count",
+        ["error_message"] = "tsql_error_message", ["error_number"] = "tsql_error_number", ["error_severity"] = "tsql_error_severity", ["error_state"] = "tsql_error_state",
+        ["error_line"] = "tsql_error_line", ["error_procedure"] = "tsql_error_procedure", ["col_length"] = "tsql_col_length", ["rtrim"] = "rtrim", ["ltrim"] = "ltrim",
+        ["eomonth"] = "tsql_eomonth", ["format"] = "tsql_format", ["quotename"] = "tsql_quotename", ["square"] = "tsql_square",
+    };
+
+    public static List<Node> Build(List<Tok> ts, int from, int to)
+    {
+        var root = new List<Node>(); var stack = new Stack<(List<Node> list, Node n)>();
+        var curList = root;
+        for (int i = from; i < to; i++)
+        {
+            var t = ts[i];
+            if (t.IsOp("(") || t.Is("CASE"))
+            {
+                var n = new Node { T = t, Kids = new List<Node>(), Case = t.Is("CASE") };
+                curList.Add(n); stack.Push((curList, n)); curList = n.Kids;
+            }
+            else if ((t.IsOp(")") && stack.Count > 0 && !stack.Peek().n.Case) || (t.Is("END") && stack.Count > 0 && stack.Peek().n.Case))
+                curList = stack.Pop().list;
+            else curList.Add(new Node { T = t });
+        }
+        return root;
+    }
+
+    public Translated Query(List<Tok> ts, int from, int to)
+    {
+        cur = new Translated();
+        cur.Sql = Emit(Build(ts, from, to), true);
+        return cur;
+    }
+    public string Expr(List<Tok> ts, int from, int to, Translated t)
+    {
+        var keep = cur; cur = t;
+        var s = Emit(Build(ts, from, to), false);
+        cur = keep; return s;
+    }
+
+    static bool IsHintGroup(Node n) => n.Group && n.Kids.Count > 0 && n.Kids.All(k => k.Group || k.T.IsOp(",") || k.T.K == K.Num || (k.T.K == K.Word && Hints.Contains(k.T.V)));
+
+    string Emit(List<Node> ns, bool top)
+    {
+        var pieces = new List<(string s, int k)>();
+        string limit = null, alias = null;
+        bool inList = false;
+        bool itemStart = false;
+        for (int i = 0; i < ns.Count; i++)
+        {
+            var n = ns[i];
+            Node next = i + 1 < ns.Count ? ns[i + 1] : null;
+            if (n.Case) { pieces.Add(("CASE " + Emit(n.Kids, false) + " END", 0)); itemStart = false; continue; }
+            if (n.Group)
+            {
+                if (IsHintGroup(n) && i > 0 && !ns[i - 1].Group && (ns[i - 1].T.K is K.Name or K.Word or K.QId)) continue;
+                pieces.Add(("(" + Emit(n.Kids, false) + ")", 0)); itemStart = false; continue;
+            }
+            var t = n.T;
+            if (inList && itemStart && next != null && !next.Group && next.T.IsOp("=") && (t.K == K.Var || t.K == K.QId || t.K == K.Str || (t.K == K.Word && !Keywords.Contains(t.V))))
+            {
+                if (t.K == K.Var) { if (top) cur.Assign.Add(t.V); } else alias = t.V;
+                i++; itemStart = false; continue;
+            }
+            itemStart = false;
+            if (t.K == K.Word)
+            {
+                if (t.Is("TOP"))
+                {
+                    if (next != null) { limit = next.Group ? Emit(next.Kids, false) : next.T.V; i++; }
+                    if (i + 1 < ns.Count && ns[i + 1].T?.Is("PERCENT") == true) { i++; limit = null; }
+                    if (i + 2 < ns.Count && ns[i + 1].T?.Is("WITH") == true && ns[i + 2].T?.Is("TIES") == true) i += 2;
+                    itemStart = inList; continue;
+                }
+                if (t.Is("WITH") && next != null && IsHintGroup(next)) { i++; continue; }
+                if (t.Is("SELECT")) { inList = true; itemStart = true; pieces.Add(("SELECT", 3)); continue; }
+                if (t.Is("DISTINCT") || t.Is("ALL")) { pieces.Add((t.V, 3)); itemStart = inList; continue; }
+                if (inList && (t.Is("FROM") || t.Is("INTO") || t.Is("WHERE") || t.Is("UNION") || t.Is("GROUP") || t.Is("ORDER") || t.Is("EXCEPT") || t.Is("INTERSECT")))
+                {
+                    if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
+                    inList = false;
+                    if (t.Is("INTO") && top && next != null) { cur.Into = NameText(next.T); i++; continue; }
+                }
+                if (t.Is("CURRENT_TIMESTAMP")) { pieces.Add(("tsql_getdate()", 0)); continue; }
+            }
+            if (t.IsOp(",") && inList)
+            {
+                if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
+                itemStart = true; pieces.Add((",", 3)); continue;
+            }
+            if ((t.K == K.Word || t.K == K.Name) && next != null && next.Group && !Keywords.Contains(t.V)) { pieces.Add((Call(t, next.Kids), 0)); i++; continue; }
+            switch (t.K)
+            {
+                case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
+                case K.QId: pieces.Add((Quote(t.V), 0)); break;
+                case K.Name: pieces.Add((NameSql(t), 0)); break;
+                case K.Str: pieces.Add(("'" + t.V.Replace("'", "''") + "'", 0)); break;
+                case K.Num: pieces.Add((t.V, 0)); break;
+                case K.Blob: pieces.Add(("X'" + (t.V.Length % 2 == 1 ? "0" : "") + t.V + "'", 0)); break;
+                case K.Var: pieces.Add((VarSql(t.V), 0)); break;
+                case K.Op:
+                    pieces.Add((t.V == "!<" ? ">=" : t.V == "!>" ? "<=" : t.V, t.V == "+" ? 1 : t.V == "-" ? 2 : t.V is "*" or "/" or "%" ? 4 : 3)); break;
+            }
+        }
+        if (alias != null) pieces.Add(("AS " + Quote(alias), 3));
+        var s = Join(pieces);
+        if (limit != null) s += " LIMIT " + limit;
+        return s;
+    }
+
+    static string Join(List<(string s, int k)> ps)
+    {
+        var sb = new StringBuilder(); var seg = new List<(string s, int k)>();
+        void Flush()
+        {
+            if (seg.Count == 0) return;
+            bool plus = false;
+            for (int j = 1; j < seg.Count; j++) if (seg[j].k == 1 && seg[j - 1].k == 0) plus = true;
+            if (!plus) { foreach (var p in seg) sb.Append(p.s).Append(' '); seg.Clear(); return; }
+            string acc = null, op = null; var term = new StringBuilder();
+            void Term()
+            {
+                string x = term.ToString().Trim(); term.Clear();
+                acc = acc == null ? x : op == "+" ? $"tsql_add({acc}, {x})" : $"({acc}) - ({x})";
+            }
+            for (int j = 0; j < seg.Count; j++)
+            {
+                if ((seg[j].k == 1 || seg[j].k == 2) && j > 0 && seg[j - 1].k == 0 && term.Length > 0) { Term(); op = seg[j].s; }
+                else term.Append(seg[j].s).Append(' ');
+            }
+            Term();
+            sb.Append(acc).Append(' '); seg.Clear();
+        }
+        foreach (var p in ps) { if (p.k == 3) { Flush(); sb.Append(p.s).Append(' '); } else { if (p.k == 0 && seg.Count > 0 && seg[^1].k == 0) Flush(); seg.Add(p); } }
+        Flush();
+        return sb.ToString().TrimEnd();
+    }
+
+    public static string Quote(string s) => "\"" + s.Replace("\"", "\"\"") + "\"";
+    static string Ident(string v) => v.Contains('#') || v.Contains('$') ? Quote(v) : v;
+
+    string VarSql(string v)
+    {
+        if (v.StartsWith("@@"))
+        {
+            string n = v[2..].ToLowerInvariant();
+            if (n == "identity") return "last_insert_rowid()";
+            cur.Vars.Add("@__" + n); return "@__" + n;
+        }
+        var tv = eng.TableVar(v);
+        if (tv != null) return Quote(tv);
+        cur.Vars.Add(v); return v;
+    }
+
+    public static string NameText(Tok t) => t.K == K.Name ? string.Join(".", t.Parts.Select(p => p.V)) : t.V;
+
+    // Multi-part names: dbo. goes, db.dbo.t attaches db, sys.objects and INFORMATION_SCHEMA.x are views of the stand-in.
+    string NameSql(Tok t)
+    {
+        var parts = t.Parts.Select(p => p.V).ToList();
+        if (parts.Count == 4) parts.RemoveAt(0);
+        if (parts.Count == 3)
+        {
+            var db = eng.AttachDb(parts[0]);
+            parts = db == null ? new() { parts[2] } : new() { db, parts[2] };
+        }
+        if (parts.Count == 2 && (parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase) || parts[0] == "")) parts.RemoveAt(0);
+        if (parts.Count == 2 && (parts[0].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[0].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase)))
+            return Quote(parts[0].ToLowerInvariant() + "_" + parts[1].ToLowerInvariant());
+        return string.Join(".", parts.Select((p, i) => p == "*" ? "*" : i < parts.Count - 1 || t.Parts[^1].K == K.QId || p.Contains('#') || p.Contains('$') ? Quote(p) : p));
+    }
+
+    static List<List<Node>> Args(List<Node> kids)
+    {
+        var r = new List<List<Node>> { new() };
+        foreach (var k in kids) { if (!k.Group && !k.Case && k.T.IsOp(",")) r.Add(new()); else r[^1].Add(k); }
+        if (r.Count == 1 && r[0].Count == 0) r.Clear();
+        return r;
+    }
+
+    public static string TypeText(List<Node> ns) => string.Concat(ns.Select(n => n.Group ? "(" + string.Join(",", Args(n.Kids).Select(a => TypeText(a))) + ")" : n.T.V));
+
+    string Call(Tok name, List<Node> kids)
+    {
+        string fn = name.Last;
+        var args = Args(kids);
+        if (name.K == K.Name && name.Parts.Count >= 2)
+        {
+            var kind = eng.RoutineKind(fn);
+            if (kind == "FN") return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
+            if (kind == "IF" || kind == "TF") return Quote(eng.Materialize(fn, args.Select(a => Emit(a, false)).ToList(), cur));
+        }
+        switch (fn.ToLowerInvariant())
+        {
+            case "cast":
+                {
+                    int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
+                    if (at < 0) break;
+                    return $"tsql_convert('{TypeText(kids.Skip(at + 1).ToList())}', {Emit(kids.Take(at).ToList(), false)})";
+                }
+            case "convert":
+                if (args.Count < 2) break;
+                return $"tsql_convert('{TypeText(args[0])}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
+            case "dateadd": case "datediff": case "datepart": case "datename":
+                if (args.Count < 2) break;
+                return $"tsql_{fn.ToLowerInvariant()}('{TypeText(args[0]).ToLowerInvariant()}'" + string.Concat(args.Skip(1).Select(a => ", " + Emit(a, false))) + ")";
+        }
+        string mapped = Funcs.TryGetValue(fn, out var m) ? m : name.K == K.Name ? NameSql(name) : fn;
+        return mapped + "(" + (args.Count == 0 && kids.Count == 1 ? Emit(kids, false) : string.Join(", ", args.Select(a => Emit(a, false)))) + ")";
+    }
+}
