@@ -161,6 +161,10 @@ class Engine
             }
             else
             {
+                string tv = r.TableVar + "_" + (++tempSeq);
+                f.TableVars[r.TableVar] = tv;
+                Exec($"CREATE TEMP TABLE {Translator.Quote(tv)} {TableBody(r.T, r.ColsA, r.ColsB, out _)}");
+                f.Temps.Add(tv);
                 RunStmts(r.Body, new Output(new TdsWriter(), null));
                 Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS SELECT * FROM {Translator.Quote(f.TableVars[r.TableVar])}", new Translated(), false);
             }
@@ -259,7 +263,9 @@ class Engine
     void RunBatchCore(string sql, Frame f, Output o)
     {
         var ts = Lexer.Lex(sql);
-        var stmts = new Parser(ts).Block(true);
+        List<Stmt> stmts;
+        try { stmts = new Parser(ts).Block(true); }
+        catch (ArgumentOutOfRangeException) { throw new SqlError(102, "Incorrect syntax near the end of the batch."); }
         var keep = frame; var keepOut = output; frame = f; output = o;
         try { RunStmts(stmts, o); }
         finally { foreach (var tv in f.TableVars.Values) f.Temps.Add(tv); DropTemps(f); frame = keep; output = keepOut; }
@@ -283,8 +289,8 @@ class Engine
             {
                 case "sp_executesql":
                     {
-                        foreach (var p in ps.Skip(2)) { f.Vars[p.Name] = p.Value; }
-                        Typed(f, ps.Count > 1 ? Conv.ToStr(ps[1].Value) : null);
+                        var dn = Typed(f, ps.Count > 1 ? Conv.ToStr(ps[1].Value) : null);
+                        for (int i = 2; i < ps.Count; i++) { if (ps[i].Name == "" && i - 2 < dn.Count) ps[i].Name = dn[i - 2]; f.Vars[ps[i].Name] = ps[i].Value; }
                         o.Depth = 1;
                         RunBatchCore(Conv.ToStr(ps[0].Value) ?? "", f, o);
                         o.Depth = 0;
@@ -320,17 +326,19 @@ class Engine
         RunBatchCore(sql, f, o);
     }
 
-    static void Typed(Frame f, string decl)
+    static List<string> Typed(Frame f, string decl)
     {
-        if (string.IsNullOrEmpty(decl)) return;
+        var names = new List<string>();
+        if (string.IsNullOrEmpty(decl)) return names;
         var ts = Lexer.Lex(decl);
         for (int i = 0; i < ts.Count; i++)
             if (ts[i].K == K.Var && i + 1 < ts.Count && ts[i + 1].K == K.Word)
             {
                 string ty = ts[i + 1].V;
-                f.Types[ts[i].V] = ty;
+                f.Types[ts[i].V] = ty; names.Add(ts[i].V);
                 if (!f.Vars.ContainsKey(ts[i].V)) f.Vars[ts[i].V] = null;
             }
+        return names;
     }
 
     static string StripName(string n)
@@ -356,11 +364,17 @@ class Engine
     }
 
     // ---- statements ----
+    int tryDepth;
     Flow RunStmts(List<Stmt> ss, Output o)
     {
         foreach (var s in ss)
         {
-            var fl = RunStmt(s, o);
+            Flow fl;
+            try { fl = RunStmt(s, o); }
+            catch (SqlError e) when (tryDepth == 0 && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
+            {
+                lastError = e; o.Error(e); fl = Flow.Normal;
+            }
             if (fl != Flow.Normal) return fl;
         }
         return Flow.Normal;
@@ -387,8 +401,9 @@ class Engine
                 if (s.B > s.A + 1) frame.Ret = Eval(t, s.A + 1, s.B);
                 return Flow.Return;
             case "try":
-                try { return RunStmts(s.Body, o); }
-                catch (SqlError e) { lastError = e; return RunStmt(s.Else, o); }
+                tryDepth++;
+                try { var fl = RunStmts(s.Body, o); tryDepth--; return fl; }
+                catch (Exception e) { tryDepth--; lastError = e as SqlError ?? new SqlError(50000, e.Message); return RunStmt(s.Else, o); }
             case "declare": Declare(t, s.A + 1, s.B); return Flow.Normal;
             case "set": Set(t, s.A + 1, s.B); return Flow.Normal;
             case "exec": case "execute": Execute(t, s.A + 1, s.B, o); return Flow.Normal;
@@ -517,7 +532,7 @@ class Engine
         int k = 0;
         text = System.Text.RegularExpressions.Regex.Replace(text, @"%[-+ 0#]*\d*(?:\.\d+)?[dsiuxX]", m => k < args.Count ? Conv.ToStr(args[k++]) : m.Value);
         if (sev <= 10) { output.Info(text); return; }
-        throw new SqlError(msg is long nn ? (int)nn : 50000, text) { Severity = Math.Min(sev, 18), Proc = frame.Proc };
+        throw new SqlError(msg is long nn ? (int)nn : 50000, text) { Severity = Math.Min(sev, 18), Proc = frame.Proc, Raised = true };
     }
 
     void Cursor(Stmt s)
@@ -585,8 +600,8 @@ class Engine
         if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
         {
             var f = new Frame();
-            foreach (var p in args.Skip(2)) f.Vars[p.name] = p.value;
-            Typed(f, args.Count > 1 ? Conv.ToStr(args[1].value) : null);
+            var dn = Typed(f, args.Count > 1 ? Conv.ToStr(args[1].value) : null);
+            for (int i = 2; i < args.Count; i++) f.Vars[args[i].name != "" ? args[i].name : i - 2 < dn.Count ? dn[i - 2] : "@P" + (i - 1)] = args[i].value;
             var keep = frame; RunBatchCore(Conv.ToStr(args[0].value) ?? "", f, o); frame = keep;
             foreach (var kv in outVars) if (f.Vars.TryGetValue(kv.Key, out var ov)) Assign(kv.Value, ov);
             return;
@@ -993,6 +1008,7 @@ class Engine
         F("tsql_error_state", a => lastError == null ? null : 1L, false);
         F("tsql_error_line", a => (long?)lastError?.Line, false);
         F("tsql_error_procedure", a => lastError?.Proc, false);
+        F("tsql_objectproperty", a => a[0] == null ? null : Scalar("SELECT xtype FROM sysobjects WHERE id = @i", ("@i", a[0])) is string x ? (Conv.ToStr(a[1]).ToLowerInvariant() switch { "isusertable" or "istable" => x == "U", "isview" => x == "V", "isprocedure" => x == "P", "isscalarfunction" => x == "FN", "istablefunction" => x is "IF" or "TF", _ => false } ? 1L : 0L) : null, false);
         F("tsql_object_id", a => S(a[0], s => ObjectId(s)), false);
         F("tsql_ident_current", a => S(a[0], s => Scalar("SELECT seq FROM sqlite_sequence WHERE name = @n", ("@n", s.Split('.')[^1].Trim('[', ']')))), false);
         F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar($"SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);

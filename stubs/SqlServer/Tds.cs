@@ -495,6 +495,6 @@ class Output
 
 class SqlError : Exception
 {
-    public int Number, Severity = 16, Line = 1; public string Proc = "";
+    public int Number, Severity = 16, Line = 1; public string Proc = ""; public bool Raised;
     public SqlError(int n, string m) : base(m) { Number = n; }
 }

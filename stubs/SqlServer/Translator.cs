@@ -146,7 +146,7 @@ class Translator
         ["user_name"] = "tsql_user", ["suser_sname"] = "tsql_user", ["suser_name"] = "tsql_user", ["host_name"] = "tsql_host", ["app_name"] = "tsql_app",
         ["scope_identity"] = "last_insert_rowid", ["ident_current"] = "tsql_ident_current", ["concat"] = "tsql_concat", ["count_big"] = "count",
         ["error_message"] = "tsql_error_message", ["error_number"] = "tsql_error_number", ["error_severity"] = "tsql_error_severity", ["error_state"] = "tsql_error_state",
-        ["error_line"] = "tsql_error_line", ["error_procedure"] = "tsql_error_procedure", ["col_length"] = "tsql_col_length", ["rtrim"] = "rtrim", ["ltrim"] = "ltrim",
+        ["error_line"] = "tsql_error_line", ["error_procedure"] = "tsql_error_procedure", ["col_length"] = "tsql_col_length", ["objectproperty"] = "tsql_objectproperty", ["rtrim"] = "rtrim", ["ltrim"] = "ltrim",
         ["eomonth"] = "tsql_eomonth", ["format"] = "tsql_format", ["quotename"] = "tsql_quotename", ["square"] = "tsql_square",
     };
 
@@ -171,9 +171,9 @@ class Translator
 
     public Translated Query(List<Tok> ts, int from, int to)
     {
-        cur = new Translated();
-        cur.Sql = Emit(Build(ts, from, to), true);
-        return cur;
+        var keep = cur; var t = cur = new Translated();
+        t.Sql = Emit(Build(ts, from, to), true);
+        cur = keep; return t;
     }
     public string Expr(List<Tok> ts, int from, int to, Translated t)
     {
@@ -182,7 +182,7 @@ class Translator
         cur = keep; return s;
     }
 
-    static bool IsHintGroup(Node n) => n.Group && n.Kids.Count > 0 && n.Kids.All(k => k.Group || k.T.IsOp(",") || k.T.K == K.Num || (k.T.K == K.Word && Hints.Contains(k.T.V)));
+    static bool IsHintGroup(Node n) => n.Group && n.Kids.Any(k => !k.Group && k.T.K == K.Word && Hints.Contains(k.T.V)) && n.Kids.All(k => k.Group || k.T.IsOp(",") || k.T.K == K.Num || (k.T.K == K.Word && Hints.Contains(k.T.V)));
 
     string Emit(List<Node> ns, bool top)
     {
@@ -197,7 +197,7 @@ class Translator
             if (n.Case) { pieces.Add(("CASE " + Emit(n.Kids, false) + " END", 0)); itemStart = false; continue; }
             if (n.Group)
             {
-                if (IsHintGroup(n) && i > 0 && !ns[i - 1].Group && (ns[i - 1].T.K is K.Name or K.Word or K.QId)) continue;
+                if (IsHintGroup(n) && i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.K is K.Name or K.QId || (ns[i - 1].T.K == K.Word && !Keywords.Contains(ns[i - 1].T.V)))) continue;
                 pieces.Add(("(" + Emit(n.Kids, false) + ")", 0)); itemStart = false; continue;
             }
             var t = n.T;
@@ -232,7 +232,11 @@ class Translator
                 if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
                 itemStart = true; pieces.Add((",", 3)); continue;
             }
-            if ((t.K == K.Word || t.K == K.Name) && next != null && next.Group && !Keywords.Contains(t.V)) { pieces.Add((Call(t, next.Kids), 0)); i++; continue; }
+            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && !Keywords.Contains(t.V))
+            {
+                bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
+                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++; continue;
+            }
             switch (t.K)
             {
                 case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
