@@ -31,7 +31,7 @@ enum Flow { Normal, Break, Continue, Return }
 
 class Engine
 {
-    public string DbName, User;
+    public string DbName, User; readonly string loginDb;
     SqliteConnection cn;
     readonly Translator tr;
     Frame frame = new();
@@ -46,7 +46,7 @@ class Engine
 
     public Engine(string db, string user)
     {
-        User = user; tr = new Translator(this);
+        User = user; tr = new Translator(this); loginDb = db;
         Open(db);
     }
 
@@ -90,7 +90,9 @@ class Engine
 
     void Exec(string sql)
     {
-        using var c = cn.CreateCommand(); c.CommandText = sql; c.ExecuteNonQuery();
+        Program.Trace("  sqlite: " + sql);
+        using var c = cn.CreateCommand(); c.CommandText = sql;
+        try { c.ExecuteNonQuery(); } catch (SqliteException e) { throw Map(e, sql); }
     }
     object Scalar(string sql, params (string, object)[] ps)
     {
@@ -474,7 +476,7 @@ class Engine
         if (i < b && t[i].IsOp("(")) { int d = 0; do { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--; i++; } while (d > 0 && i < b); }
         return i;
     }
-    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.V));
+    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.Is("max") ? "-1" : x.V));
 
     void Declare(List<Tok> t, int a, int b)
     {
@@ -915,6 +917,13 @@ class Engine
                 return;
             }
         }
+        if ((first.Is("UPDATE") || first.Is("DELETE")) && JoinedDml(t, a, b) is { } jd)
+        {
+            var rj = Run(jd.sql, jd.q, false);
+            rowCount = Math.Max(0, rj.Affected);
+            if (!noCount) o.Done(rowCount, true);
+            return;
+        }
         var q = tr.Query(t, a, b);
         string sql = q.Sql;
         if (first.Is("INSERT") && !t[a + 1].Is("INTO")) sql = "INSERT INTO" + sql[6..];
@@ -948,6 +957,65 @@ class Engine
             rowCount = Math.Max(0, r.Affected);
             if (!noCount && (first.Is("INSERT") || first.Is("UPDATE") || first.Is("DELETE") || first.Is("MERGE"))) o.Done(rowCount, true);
         }
+    }
+
+    static int TopLevel(List<Tok> t, int from, int to, string kw)
+    {
+        int d = 0, cd = 0;
+        for (int i = from; i < to; i++)
+        {
+            if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+            else if (t[i].Is("CASE")) cd++; else if (t[i].Is("END")) cd--;
+            else if (d == 0 && cd == 0 && t[i].Is(kw)) return i;
+        }
+        return -1;
+    }
+
+    // UPDATE x SET .. FROM .. JOIN .. and DELETE x FROM .. JOIN ..: the target's rows are found by rowid through the joined query.
+    (string sql, Translated q)? JoinedDml(List<Tok> t, int a, int b)
+    {
+        bool upd = t[a].Is("UPDATE");
+        int i = a + 1;
+        if (!upd && t[i].Is("FROM")) i++;
+        var x = t[i];
+        int set = upd ? i + 1 : -1;
+        if (upd && (set >= b || !t[set].Is("SET"))) return null;
+        int from = upd ? TopLevel(t, set + 1, b, "FROM") : i + 1;
+        if (from < 0 || from >= b || !t[from].Is("FROM")) return null;
+        int where = TopLevel(t, from + 1, b, "WHERE"); if (where < 0) where = b;
+        string xn = x.Last, real = null;
+        var q = new Translated();
+        for (int k = from + 1, d = 0; k < where; k++)
+        {
+            if (t[k].IsOp("(")) d++; else if (t[k].IsOp(")")) d--;
+            if (d != 0 || !(t[k].K is K.Name or K.QId or K.Word) || (t[k].K == K.Word && Parser.IsKeyword(t[k].V))) continue;
+            int n = k + 1; if (n < where && t[n].Is("AS")) n++;
+            bool aliased = n < where && (t[n].K == K.QId || (t[n].K == K.Word && !Parser.IsKeyword(t[n].V)));
+            if ((aliased && t[n].V.Equals(xn, StringComparison.OrdinalIgnoreCase)) || (!aliased && t[k].Last.Equals(xn, StringComparison.OrdinalIgnoreCase))) { real = tr.Expr(t, k, k + 1, q); break; }
+        }
+        string xq = Translator.Quote(xn);
+        string fromSql = tr.Expr(t, from + 1, where, q);
+        if (real == null) { real = tr.Expr(t, i, i + 1, q); fromSql = real + " AS " + xq + ", " + fromSql; }
+        string whereSql = where < b ? " WHERE " + tr.Expr(t, where + 1, b, q) : "";
+        if (!upd) return ($"DELETE FROM {real} WHERE rowid IN (SELECT {xq}.rowid FROM {fromSql}{whereSql})", q);
+        var cols = new List<string>(); var vals = new List<string>();
+        foreach (var (p, e) in SplitCommas(t, set + 1, from))
+        {
+            string col = Translator.Quote(t[p].Last), op = t[p + 1].V, v = tr.Expr(t, p + 2, e, q);
+            if (op == "+=") v = $"tsql_add({xq}.{col}, ({v}))"; else if (op == "-=") v = $"{xq}.{col} - ({v})";
+            cols.Add(col); vals.Add(v);
+        }
+        return ($"UPDATE {real} AS {xq} SET {string.Join(", ", cols.Select((c, k) => $"{c} = __u.v{k}"))} FROM (SELECT {xq}.rowid AS __rid, {string.Join(", ", vals.Select((v, k) => $"{v} AS v{k}"))} FROM {fromSql}{whereSql}) AS __u WHERE {xq}.rowid = __u.__rid", q);
+    }
+
+    public void Reset()
+    {
+        if (tranCount > 0) { tranCount = 0; try { Exec("ROLLBACK"); } catch { } }
+        var temps = new List<string>();
+        using (var c = cn.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table'"; using var r = c.ExecuteReader(); while (r.Read()) temps.Add(r.GetString(0)); }
+        foreach (var n in temps) Exec($"DROP TABLE IF EXISTS temp.{Translator.Quote(n)}");
+        noCount = false;
+        if (!DbName.Equals(loginDb, StringComparison.OrdinalIgnoreCase)) Open(loginDb);
     }
 
     // ---- SQLite functions with T-SQL's meaning ----
@@ -1064,6 +1132,7 @@ class Parser
 {
     readonly List<Tok> t; public int P;
     public Parser(List<Tok> ts) { t = ts; }
+    public static bool IsKeyword(string w) => Starters.Contains(w) || w.ToUpperInvariant() is "FROM" or "WHERE" or "JOIN" or "INNER" or "LEFT" or "RIGHT" or "FULL" or "OUTER" or "CROSS" or "ON" or "AND" or "OR" or "AS" or "WITH" or "NOT" or "IN" or "IS" or "NULL" or "GROUP" or "ORDER" or "HAVING" or "UNION";
 
     static readonly HashSet<string> Starters = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","INSERT","UPDATE","DELETE","DECLARE","SET","IF","ELSE","WHILE","BEGIN","END","RETURN","EXEC","EXECUTE","CREATE","DROP","ALTER","PRINT",

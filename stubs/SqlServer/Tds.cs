@@ -166,14 +166,16 @@ class TdsSession
 
     public TdsSession(TcpClient c) { s = c.GetStream(); }
 
+    bool reset;
     (int type, byte[] data)? ReadMessage()
     {
-        var ms = new MemoryStream(); int type = 0;
+        var ms = new MemoryStream(); int type = 0; bool firstPacket = true;
         var h = new byte[8];
         while (true)
         {
             if (!ReadFull(h, 8)) return null;
             type = h[0]; int len = (h[2] << 8) | h[3];
+            if (firstPacket) { reset = (h[1] & 0x08) != 0; firstPacket = false; }
             var body = new byte[len - 8];
             if (!ReadFull(body, body.Length)) return null;
             ms.Write(body);
@@ -211,6 +213,7 @@ class TdsSession
                 if (m == null) break;
                 var (type, data) = m.Value;
                 var w = new TdsWriter();
+                if (reset && Eng != null) Eng.Reset();
                 switch (type)
                 {
                     case 0x12: PreLogin(w); break;
