@@ -72,9 +72,11 @@ class Engine
 
     public void Close() { try { cn?.Dispose(); } catch { } }
 
+    bool inSchema;
     void RunSchema()
     {
         if (!Directory.Exists(Program.SchemaDir)) return;
+        inSchema = true;
         foreach (var f in Directory.GetFiles(Program.SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x), StringComparer.Ordinal))
         {
             var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
@@ -86,6 +88,7 @@ class Engine
                 catch (Exception e) { Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
             }
         }
+        inSchema = false;
     }
 
     void Exec(string sql)
@@ -105,7 +108,7 @@ class Engine
     void SysViews()
     {
         const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
-        const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, lower(p.type) AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
+        const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, replace(lower(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, 1, instr(p.type, '(') - 1) ELSE p.type END), 'integer', 'int') AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
         Exec($"CREATE TEMP VIEW IF NOT EXISTS sysobjects AS {objs}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_objects\" AS SELECT * FROM sysobjects");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_tables\" AS SELECT * FROM sysobjects WHERE xtype = 'U'");
@@ -416,7 +419,7 @@ class Engine
             case "commit": if (tranCount > 0) { Commit(); if (tranCount == 0) o.TranEvent(9); } return Flow.Normal;
             case "rollback": if (tranCount > 0) { Rollback(); o.TranEvent(10); } return Flow.Normal;
             case "save": return Flow.Normal;
-            case "use": Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
+            case "use": if (inSchema) return Flow.Normal; Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
             case "grant": case "deny": case "revoke": case "goto": case "waitfor": return Flow.Normal;
@@ -893,6 +896,8 @@ class Engine
                     Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
                 }
             }
+            else if (t[k].Is("ADD") && TopLevel(t, k, b, "DEFAULT") is int df && df > 0 && TopLevel(t, df, b, "FOR") is int fo && fo > 0)
+                SetDefault(t[a + 2].Last, t[fo + 1].Last, tr.Expr(t, df + 1, fo, new Translated()));
             else if (t[k].Is("DROP") && t[k + 1].Is("COLUMN")) foreach (var (x, _) in SplitCommas(t, k + 2, b)) Exec($"ALTER TABLE {nm} DROP COLUMN {Translator.Quote(t[x].Last)}");
             return;
         }
@@ -1006,6 +1011,33 @@ class Engine
             cols.Add(col); vals.Add(v);
         }
         return ($"UPDATE {real} AS {xq} SET {string.Join(", ", cols.Select((c, k) => $"{c} = __u.v{k}"))} FROM (SELECT {xq}.rowid AS __rid, {string.Join(", ", vals.Select((v, k) => $"{v} AS v{k}"))} FROM {fromSql}{whereSql}) AS __u WHERE {xq}.rowid = __u.__rid", q);
+    }
+
+    // ALTER TABLE .. ADD DEFAULT .. FOR col: SQLite keeps defaults only in the CREATE text, so the text is amended in place.
+    void SetDefault(string table, string col, string expr)
+    {
+        var sql = Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", ("@n", table)) as string;
+        if (sql == null) throw new SqlError(4902, $"Cannot find the object \"{table}\" because it does not exist or you do not have permissions.");
+        int at = sql.IndexOf(Translator.Quote(col) + " ", StringComparison.OrdinalIgnoreCase);
+        if (at < 0) return;
+        int d = 0, i = at; bool q = false;
+        for (; i < sql.Length; i++)
+        {
+            char c = sql[i];
+            if (c == '\'') q = !q;
+            else if (q) continue;
+            else if (c == '(') d++;
+            else if (c == ')') { if (d == 0) break; d--; }
+            else if (c == ',' && d == 0) break;
+        }
+        var def = sql[at..i];
+        int old = def.IndexOf(" DEFAULT (", StringComparison.Ordinal);
+        if (old >= 0) return;
+        sql = sql[..i] + $" DEFAULT ({expr})" + sql[i..];
+        long ver = (long)Scalar("PRAGMA schema_version");
+        Exec("PRAGMA writable_schema = ON");
+        try { Scalar("UPDATE sqlite_master SET sql = @s WHERE type = 'table' AND name = @n COLLATE NOCASE", ("@s", sql), ("@n", table)); Exec($"PRAGMA schema_version = {ver + 1}"); }
+        finally { Exec("PRAGMA writable_schema = OFF"); }
     }
 
     public void Reset()

@@ -487,6 +487,7 @@ class Output
     public void Error(Exception e)
     {
         error = true;
+        if (sess == null) Console.Error.WriteLine("error: " + e.Message);
         if (e is SqlError se) w.Message(true, se.Number, 1, se.Severity, se.Message, se.Proc, se.Line);
         else w.Message(true, 50000, 1, 16, e.Message, "", 1);
     }

@@ -232,7 +232,7 @@ class Translator
                 if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
                 itemStart = true; pieces.Add((",", 3)); continue;
             }
-            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && !Keywords.Contains(t.V))
+            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT")))
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
                 pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++; continue;
