@@ -68,17 +68,22 @@ Public Module Message
         Return MsgBox(Prompt, Style Or MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight, Title)
     End Function
 
-    Public Function Msg(ByVal Code As MessageCodes) As MsgBoxResult
+    ' Coded messages: 1 (MessageCodes.msgSaveChanges) asks to save, 4 reports success, 5 failure.
+    Public Function Msg(ByVal Code As Integer) As MsgBoxResult
         Select Case Code
             Case MessageCodes.msgSaveChanges
                 Return Msg("آيا تغييرات ذخيره شود؟", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+            Case 4 : Return Msg(".عمليات با موفقيت انجام شد")
+            Case 5 : Return Msg(".عمليات انجام نشد", MsgBoxStyle.Critical)
         End Select
-        Return MsgBoxResult.Ok
+        Return Msg("پيام شماره " & Code)
     End Function
 
-    Public Function eMsg(ByVal Code As Integer, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
+    ' A coded message (enmMssg) or a text.
+    Public Function eMsg(ByVal Code As Object, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
         Dim S As String
-        Select Case Code
+        If TypeOf Code Is String Then Return Msg(Code, Style)
+        Select Case CInt(Code)
             Case 1 : S = "خطا در برقراري ارتباط با سرور"
             Case 2 : S = "كد نامعتبر است."
             Case 3 : S = "امكانات لازم براي اين عمل وجود ندارد."
@@ -94,9 +99,5 @@ Public Module Message
             Case Else : S = "پيام شماره " & Code
         End Select
         Return Msg(S, Style)
-    End Function
-
-    Public Function eMsg(ByVal Prompt As String, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
-        Return Msg(Prompt, Style)
     End Function
 End Module

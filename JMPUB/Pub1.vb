@@ -17,7 +17,7 @@ Public Module Pub1
     Public mvarsystemName As String = ""
     Public mvarDeveloperFlag As Boolean
     Public mvarUserTypeCode As Integer
-    Public mvarserverName As String = ""
+    Public mvarServerName As String = ""
     Public mvarDatabaseName As String = ""
     Public mvarODBCName As String = ""
     Public mvarRepCon As String = ""
@@ -63,6 +63,9 @@ Public Module Pub1
     Public bool1 As Boolean
     Public PossibleErrors As String = ""
     Public Global_Error As Integer
+    ' Extra data of the last error for the error dialog (Errdlg): a reader and its column names.
+    Public Varray As Object
+    Public ErrDataFNames As String = ""
 
     Public ArrayMonth() As String = {"", "فروردين", "ارديبهشت", "خرداد", "تير", "مرداد", "شهريور", "مهر", "آبان", "آذر", "دي", "بهمن", "اسفند"}
     ' Labels by CallTypeEnum: 1 goods, 2 assets (kept by place), 3 services.
@@ -88,7 +91,51 @@ Public Module Pub1
         Public IsDel As Boolean
         Public IsReadAll As Boolean
         Public IsWriteAll As Boolean
+
+        ' Enables the form's buttons and menu items by these rights: names with New/Save/Ins need IsWrite, Mod/Edit IsMod, Del IsDel.
+        Public Sub FindMenuItems(ByVal Frm As Control)
+            For Each C As Control In Frm.Controls
+                If TypeOf C Is ButtonBase Then C.Enabled = C.Enabled And Allowed(C.Name)
+                If TypeOf C Is ToolStrip Then
+                    For Each I As ToolStripItem In CType(C, ToolStrip).Items
+                        I.Enabled = I.Enabled And Allowed(I.Name)
+                    Next
+                End If
+                If C.HasChildren Then FindMenuItems(C)
+            Next
+        End Sub
+        Private Function Allowed(ByVal Name As String) As Boolean
+            Name = LCase(Name)
+            If Name.Contains("del") Then Return IsDel
+            If Name.Contains("mod") Or Name.Contains("edit") Then Return IsMod
+            If Name.Contains("new") Or Name.Contains("save") Or Name.Contains("ins") Then Return IsWrite
+            Return True
+        End Function
     End Structure
+
+    ' The running system's code.
+    Public ReadOnly Property SysCode As Integer
+        Get
+            Return mvarSystemCode
+        End Get
+    End Property
+
+    ' Operation codes of screens whose rights are read by name.
+    Public Class modCodes
+        Public Enum FormName
+            frmTotalDocBack = 4118
+        End Enum
+    End Class
+
+    Public Enum enmState
+        StateInsert = 2
+        StateModify = 3
+    End Enum
+
+    Public Enum enuState
+        stAdd = 2
+        stEdit = 3
+    End Enum
 
     Public Enum RdType
         Rasid = 1
@@ -214,6 +261,8 @@ Public Module Pub1
         mAsstant = 4
         A_AstAccIdent = 4
         A_MoeinAccIdent = 4
+        [معین] = 4
+        [كل] = 3
         RPDesc = 5
     End Enum
 

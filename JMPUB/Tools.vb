@@ -135,6 +135,11 @@ Public Module Tools
         Next
     End Sub
 
+    ' Enables (or disables) all the controls of the form.
+    Public Sub DEFrm(ByVal Frm As Form, ByVal Enable As Boolean)
+        GroupEnaDisa(Frm, "", Enable)
+    End Sub
+
     ' The form state the user may enter for a record of OldUser: None when refused, View when it is another's record.
     Public Function AllowState(ByVal NState As enmFormState, ByVal OldUser As Integer, ByVal UserCode As Integer, ByVal UserAcR As typAccess, Optional ByVal Silent As Boolean = False) As enmFormState
         Dim Code As Integer

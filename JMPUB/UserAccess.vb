@@ -9,8 +9,10 @@ Public Module UserAccess
         Rights = SQLLib.SelectX("Select * From Z_UserAccess Where SysCode = " & objConnect.SystemCode & " And UserTypeCode = " & objConnect.UserTypeCode, ErrLevel:=1)
     End Sub
 
-    ' Rights of the user in the system on the operation; 0 for user or system means the logged-in one. A developer may do all.
-    Public Function AccessRight(ByVal UserCode As Integer, ByVal SysCode As Integer, ByVal OpCode As Integer) As typAccess
+    ' Rights of the user in the system on the operation; 0 for user or system means the logged-in one (so does a
+    ' missing system: AccessRight(user, op)). A developer may do all.
+    Public Function AccessRight(ByVal UserCode As Integer, ByVal SysCode As Integer, Optional ByVal OpCode As Integer = Integer.MinValue) As typAccess
+        If OpCode = Integer.MinValue Then OpCode = SysCode : SysCode = 0
         Dim A As New typAccess With {.OpCode = OpCode}
         If UserCode = 0 Then UserCode = Val(MyUserCode)
         If SysCode = 0 Then SysCode = objConnect.SystemCode

@@ -30,7 +30,7 @@ Public Class clsConnect
     End Property
     Public ReadOnly Property ServerName As String
         Get
-            Return mvarserverName
+            Return mvarServerName
         End Get
     End Property
     Public ReadOnly Property DatabaseName As String
@@ -53,10 +53,13 @@ Public Class clsConnect
             Return mvarSyncDatabaseName
         End Get
     End Property
-    Public ReadOnly Property RepPath As String
+    Public Property RepPath As String
         Get
             Return mvarrepPath
         End Get
+        Set(value As String)
+            mvarrepPath = value
+        End Set
     End Property
     Public ReadOnly Property RepCon As String
         Get
