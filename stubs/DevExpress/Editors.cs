@@ -100,6 +100,7 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
+        public SimpleButtonImageOptions ContextImageOptions { get; } = new SimpleButtonImageOptions();
         public new Image Image { get => base.Image; set { base.Image = value; ImageOptions.Image = value; } }
         public ImageLocation ImageLocation { get; set; }
         public BorderStyles ButtonStyle { get; set; }
@@ -115,7 +116,7 @@ namespace DevExpress.XtraEditors
         protected override void OnHandleCreated(EventArgs e)
         {
             base.OnHandleCreated(e);
-            if (base.Image == null && ImageOptions.Image != null) base.Image = ImageOptions.Image;
+            if (base.Image == null) base.Image = ImageOptions.Image ?? ContextImageOptions.Image;
             if (base.Image != null && !string.IsNullOrEmpty(Text)) TextImageRelation = TextImageRelation.ImageBeforeText;
         }
     }
@@ -169,6 +170,7 @@ namespace DevExpress.XtraEditors
         public ImageLocation CaptionImageLocation { get; set; }
         public new BorderStyles BorderStyle { get; set; }
         public GroupCaptionImageOptions CaptionImageOptions { get; } = new GroupCaptionImageOptions();
+        public bool UseDisabledStatePainter { get; set; } = true;
         public Image CaptionImage { get; set; }
         public void BeginInit() { }
         public void EndInit() { }
@@ -215,6 +217,8 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public bool HotTrackItems { get; set; }
+        public HighlightStyle HighlightedItemStyle { get; set; }
+        public bool IncrementalSearch { get; set; }
     }
 
     public class CheckedListBoxControl : CheckedListBox
@@ -643,12 +647,15 @@ namespace DevExpress.XtraEditors
             };
             return list;
         }
+        public event QueryResultValueEventHandler QueryResultValue;
         protected override object PopupValue(Control popup)
         {
             var list = (CheckedListBox)popup;
             int off = list.Items.Count > Properties.Items.Count ? 1 : 0;
             for (int k = 0; k < Properties.Items.Count; k++) Properties.Items[k].CheckState = list.GetItemCheckState(k + off);
-            return Properties.JoinChecked(false);
+            var a = new QueryResultValueEventArgs { Value = Properties.JoinChecked(false) };
+            QueryResultValue?.Invoke(this, a);
+            return a.Value;
         }
         protected override void ShowValue()
         {
@@ -882,5 +889,13 @@ namespace DevExpress.XtraEditors.Drawing { }
 namespace DevExpress.XtraEditors.ViewInfo { }
 namespace DevExpress.XtraEditors.ButtonPanel
 {
-    public interface IBaseButton { }
+    public interface IBaseButton { IButtonProperties Properties { get; } }
+    public interface IButtonProperties
+    {
+        string Caption { get; set; }
+        object Tag { get; set; }
+        bool Checked { get; set; }
+        bool Enabled { get; set; }
+        bool Visible { get; set; }
+    }
 }

@@ -164,6 +164,9 @@ namespace DevExpress.XtraEditors.Repository
         public Size PopupFormMinSize { get; set; }
         public PopupBorderStyles PopupBorderStyle { get; set; }
         public AppearanceObject AppearanceDropDown { get; } = new AppearanceObject();
+        public bool SuppressMouseEventOnOuterMouseClick { get; set; }
+        public bool CloseOnLostFocus { get; set; } = true;
+        public PopupWidthMode PopupWidthMode { get; set; }
         public event CancelEventHandler QueryPopUp, QueryCloseUp;
         public event EventHandler Popup;
         public event CloseUpEventHandler CloseUp;
@@ -208,10 +211,10 @@ namespace DevExpress.XtraEditors.Repository
         public object DataSource { get => dataSource; set { dataSource = value; Changed(); } }
         public string ValueMember { get => valueMember; set { valueMember = value ?? ""; Changed(); } }
         public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; Changed(); } }
+        public string KeyMember { get; set; } = "";
         public int PopupWidth { get; set; }
         public int DropDownRows { get; set; } = 7;
         public BestFitMode BestFitMode { get; set; }
-        public PopupWidthMode PopupWidthMode { get; set; }
         public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
         public bool CaseSensitiveSearch { get; set; }
@@ -269,6 +272,8 @@ namespace DevExpress.XtraEditors.Repository
     {
         // The popup grid view; its type lives with the grid (stubs/DevExpressGrid), so it is held as Object here.
         public object View { get; set; }
+        public object PopupView { get => View; set => View = value; }
+        public GridLookUpViewType ViewType { get; set; }
         public GridLookUpViewType PopupViewType { get; set; }
         public int PopupFilterMode { get; set; }
         public bool AutoComplete { get; set; }
@@ -302,9 +307,8 @@ namespace DevExpress.XtraEditors.Repository
         public bool FullFocusRect { get; set; }
         public CheckBoxOptions CheckBoxOptions { get; } = new CheckBoxOptions();
         public ImageOptionsCheck ImageOptions { get; } = new ImageOptionsCheck();
-        public event EventHandler CheckedChanged;
-        public event CancelEventHandler QueryCheckStateByValue;
-        internal void RaiseCheckedChanged(object s) => CheckedChanged?.Invoke(s, EventArgs.Empty);
+        public event EventHandler CheckedChanged, CheckStateChanged;
+        internal void RaiseCheckedChanged(object s) { CheckedChanged?.Invoke(s, EventArgs.Empty); CheckStateChanged?.Invoke(s, EventArgs.Empty); }
         internal CheckState StateOf(object v)
         {
             if (ValueCompare.Same(v, ValueChecked)) return CheckState.Checked;
@@ -433,6 +437,8 @@ namespace DevExpress.XtraEditors.Repository
         public int DropDownRows { get; set; } = 7;
         public bool IncrementalSearch { get; set; }
         public bool ShowToolTipForTrimmedText { get; set; }
+        public bool ItemAutoHeight { get; set; }
+        public DefaultBoolean ForceUpdateEditValue { get; set; }
         public DefaultBoolean ShowToolTipForTrimmedTextSet { get; set; }
         public CheckedListBoxItemCollection GetItems() => Items;
         void FillFromSource()
