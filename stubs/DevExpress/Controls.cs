@@ -61,7 +61,7 @@ namespace DevExpress.XtraEditors.Controls
         public int Index { get; internal set; }
         internal string Glyph => !string.IsNullOrEmpty(Caption) ? Caption : Kind switch
         {
-            ButtonPredefines.Combo => "▾", ButtonPredefines.Down => "▾", ButtonPredefines.DropDown => "▾", ButtonPredefines.Up => "▴",
+            ButtonPredefines.Combo => "▼", ButtonPredefines.Down => "▼", ButtonPredefines.DropDown => "▼", ButtonPredefines.Up => "▲",
             ButtonPredefines.Close => "×", ButtonPredefines.Delete => "×", ButtonPredefines.Clear => "×", ButtonPredefines.Plus => "+", ButtonPredefines.Minus => "-",
             ButtonPredefines.OK => "✓", ButtonPredefines.Search => "?", _ => "…"
         };
@@ -213,10 +213,10 @@ namespace DevExpress.XtraEditors.Controls
     }
     public class CheckedListBoxItemCollection : NotifyingCollection<CheckedListBoxItem>
     {
-        public CheckedListBoxItem Add(object value) { var i = new CheckedListBoxItem(value); Add(i); return i; }
-        public CheckedListBoxItem Add(object value, bool isChecked) { var i = new CheckedListBoxItem(value, isChecked); Add(i); return i; }
-        public CheckedListBoxItem Add(object value, string description) { var i = new CheckedListBoxItem(value, description); Add(i); return i; }
-        public CheckedListBoxItem Add(object value, string description, CheckState state, bool enabled) { var i = new CheckedListBoxItem(value, description, state, enabled); Add(i); return i; }
+        public CheckedListBoxItem Add(object value) { var i = value as CheckedListBoxItem ?? new CheckedListBoxItem(value); base.Add(i); return i; }
+        public CheckedListBoxItem Add(object value, bool isChecked) { var i = new CheckedListBoxItem(value, isChecked); base.Add(i); return i; }
+        public CheckedListBoxItem Add(object value, string description) { var i = new CheckedListBoxItem(value, description); base.Add(i); return i; }
+        public CheckedListBoxItem Add(object value, string description, CheckState state, bool enabled) { var i = new CheckedListBoxItem(value, description, state, enabled); base.Add(i); return i; }
         public List<object> GetCheckedValues() => this.Where(i => i.CheckState == CheckState.Checked).Select(i => i.Value).ToList();
         public CheckedListBoxItem this[object value] => this.FirstOrDefault(i => ValueCompare.Same(i.Value, value));
     }

@@ -34,6 +34,7 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public bool AllowFormSkin { get; set; }
         public bool AllowMdiBar { get; set; }
+        public bool ShowMdiChildCaptionInParentTitle { get; set; }
         public FormShowMode FormShowMode { get; set; }
         public ImageOptionsForm IconOptions { get; } = new ImageOptionsForm();
     }
@@ -281,8 +282,8 @@ namespace DevExpress.XtraEditors
         public new bool Focus() => Inner != null && Inner.CanFocus ? Inner.Focus() : base.Focus();
         public new bool Focused => base.Focused || (Inner?.ContainsFocus ?? false);
         public override string Text { get => Inner != null ? Inner.Text : base.Text; set { if (Inner != null) Inner.Text = value; else base.Text = value; } }
-        public override Color BackColor { get => Inner?.BackColor ?? base.BackColor; set { base.BackColor = value; if (Inner != null) Inner.BackColor = value; } }
-        public override Color ForeColor { get => Inner?.ForeColor ?? base.ForeColor; set { base.ForeColor = value; if (Inner != null) Inner.ForeColor = value; } }
+        public override Color BackColor { get => base.BackColor; set { base.BackColor = value; if (Inner != null) Inner.BackColor = value; } }
+        public override Color ForeColor { get => base.ForeColor; set { base.ForeColor = value; if (Inner != null) Inner.ForeColor = value; } }
         public override ContextMenuStrip ContextMenuStrip { get => base.ContextMenuStrip; set { base.ContextMenuStrip = value; if (Inner != null) Inner.ContextMenuStrip = value; } }
 
         public virtual object EditValue { get => editValue; set => SetEditValue(value, true); }
@@ -308,7 +309,9 @@ namespace DevExpress.XtraEditors
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
         // Settings (Properties) changed: show them.
-        protected internal virtual void OnPropertiesChanged() { if (Inner is TextBoxBase t) t.ReadOnly = props.ReadOnly; Show(); }
+        bool applied;
+        protected internal virtual void OnPropertiesChanged() { applied = true; if (Inner is TextBoxBase t) t.ReadOnly = props.ReadOnly; Show(); }
+        protected override void OnCreateControl() { base.OnCreateControl(); if (!applied) OnPropertiesChanged(); }
         public virtual string DisplayText => props.GetDisplayText(editValue);
         public bool ReadOnly { get => props.ReadOnly; set => props.ReadOnly = value; }
         public bool IsModified { get; set; }
@@ -388,7 +391,8 @@ namespace DevExpress.XtraEditors
         {
             if (Box != null)
             {
-                Box.MaxLength = Properties.MaxLength > 0 ? Properties.MaxLength : 32767;
+                var m = Properties.Mask;
+                Box.MaxLength = Properties.MaxLength > 0 ? Properties.MaxLength : m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask) ? m.EditMask.Replace("\\", "").Length : 32767;
                 Box.CharacterCasing = Properties.CharacterCasing;
                 Box.PasswordChar = Properties.PasswordChar;
                 Box.UseSystemPasswordChar = Properties.UseSystemPasswordChar;
@@ -430,6 +434,7 @@ namespace DevExpress.XtraEditors
                 string mask = m.EditMask.Replace("\\", "");
                 int pos = b.SelectionStart;
                 if (pos >= mask.Length) { e.Handled = true; return; }
+                if ("09#L?&CAa".IndexOf(mask[pos]) < 0 && e.KeyChar == mask[pos]) return;
                 while (pos < mask.Length && "09#L?&CAa".IndexOf(mask[pos]) < 0) { b.SelectedText = mask[pos].ToString(); pos++; }
                 if (pos >= mask.Length) { e.Handled = true; return; }
                 char k = mask[pos];
@@ -452,7 +457,7 @@ namespace DevExpress.XtraEditors
             if (Properties.TextEditStyle != TextEditStyles.HideTextEditor)
                 foreach (var eb in Properties.Buttons.Where(x => x.Visible).Reverse())
                 {
-                    var b = new Button { Text = eb.Image == null ? eb.Glyph : "", Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 20, Dock = eb.IsLeft ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
+                    var b = new Button { Text = eb.Image == null ? eb.Glyph : "", Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 22, Padding = Padding.Empty, Dock = eb.IsLeft ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
                     b.Click += (s, e) => PerformClick(eb);
                     Controls.Add(b); buttons.Add(b);
                 }
@@ -525,9 +530,10 @@ namespace DevExpress.XtraEditors
     public class ListEditBase : PopupBaseEdit
     {
         protected ComboBox Combo => (ComboBox)Inner;
+        int lastIndex = -1;
         public ListEditBase()
         {
-            Combo.SelectedIndexChanged += (s, e) => { if (Showing) return; UserChanged(ItemValue(Combo.SelectedIndex)); OnSelectedIndexChanged(); };
+            Combo.SelectedIndexChanged += (s, e) => { if (!Showing) UserChanged(ItemValue(Combo.SelectedIndex)); if (Combo.SelectedIndex != lastIndex) { lastIndex = Combo.SelectedIndex; OnSelectedIndexChanged(); } };
             Combo.TextUpdate += (s, e) => { if (Combo.DropDownStyle == ComboBoxStyle.DropDown && Combo.SelectedIndex < 0) UserChanged(Combo.Text); };
         }
         protected override Control CreateInner() => new ComboBox { DropDownStyle = ComboBoxStyle.DropDown, IntegralHeight = false };
@@ -629,7 +635,7 @@ namespace DevExpress.XtraEditors
     {
         protected override RepositoryItem CreateProperties() => new RepositoryItemCheckedComboBoxEdit();
         public new RepositoryItemCheckedComboBoxEdit Properties => (RepositoryItemCheckedComboBoxEdit)base.Properties;
-        public CheckedComboBoxEdit() { if (Box != null) Box.ReadOnly = true; }
+        public CheckedComboBoxEdit() { if (Box != null) Box.ReadOnly = true; EditValue = ""; }
         protected override Control CreatePopupControl()
         {
             var p = Properties;
@@ -755,7 +761,7 @@ namespace DevExpress.XtraEditors
         protected CheckBox Check => (CheckBox)Inner;
         public CheckEdit()
         {
-            Check.CheckStateChanged += (s, e) => { if (Showing) return; UserChanged(Properties.ValueOf(Check.CheckState)); OnCheckedChanged(); };
+            Check.CheckStateChanged += (s, e) => { if (!Showing) UserChanged(Properties.ValueOf(Check.CheckState)); };
             Check.AutoCheck = true;
             EditValue = false;
         }
@@ -767,7 +773,13 @@ namespace DevExpress.XtraEditors
         public bool Checked { get => CheckState == CheckState.Checked; set => CheckState = value ? CheckState.Checked : CheckState.Unchecked; }
         public CheckState CheckState { get => Properties.StateOf(EditValue); set => EditValue = Properties.ValueOf(value); }
         protected override void ShowValue() { Check.CheckState = Properties.StateOf(EditValue); }
-        protected override void OnEditValueChanged() { base.OnEditValueChanged(); if (Showing || !Check.Focused) { } }
+        CheckState last = CheckState.Unchecked;
+        protected override void OnEditValueChanged()
+        {
+            base.OnEditValueChanged();
+            var st = CheckState;
+            if (st != last) { last = st; OnCheckedChanged(); }
+        }
         protected internal override void OnPropertiesChanged()
         {
             Check.Text = Properties.Caption; Check.ThreeState = Properties.AllowGrayed; Check.AutoCheck = !Properties.ReadOnly;
