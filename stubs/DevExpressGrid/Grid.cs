@@ -1,0 +1,214 @@
+// Stand-in for DevExpress.XtraGrid (GridControl, columns, summaries): shows its MainView's rows in a WinForms DataGridView.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+using DevExpress.Data;
+using DevExpress.Utils;
+using DevExpress.XtraGrid.Columns;
+using DevExpress.XtraGrid.Views.Base;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraGrid
+{
+    public enum ColumnSortMode { Default, Value, DisplayText, Custom }
+
+    public class GridControl : UserControl, ISupportInitialize
+    {
+        public const int InvalidRowHandle = int.MinValue, NewItemRowHandle = int.MinValue + 1, AutoFilterRowHandle = int.MinValue + 2;
+        internal readonly DataGridView Table = new DataGridView { Dock = DockStyle.Fill, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersWidth = 24, SelectionMode = DataGridViewSelectionMode.RowHeaderSelect };
+        internal readonly DataGridView Footer = new DataGridView { Dock = DockStyle.Bottom, Height = 24, ReadOnly = true, ColumnHeadersVisible = false, RowHeadersWidth = 24, AllowUserToAddRows = false, Visible = false, ScrollBars = ScrollBars.None };
+        internal readonly TextBox FindBox = new TextBox { Dock = DockStyle.Top, Visible = false };
+        readonly Panel navPanel = new Panel { Dock = DockStyle.Bottom, Height = 24, Visible = false };
+        readonly Label navLabel = new Label { Dock = DockStyle.Fill, TextAlign = ContentAlignment.MiddleLeft };
+        object dataSource; string dataMember = ""; BaseView mainView; bool useNav;
+
+        public GridControl()
+        {
+            Controls.Add(Table); Controls.Add(FindBox); Controls.Add(Footer); Controls.Add(navPanel);
+            foreach (var t in new[] { ">|", ">", "<", "|<" })
+            {
+                var b = new Button { Text = t, Dock = DockStyle.Left, Width = 28 }; navPanel.Controls.Add(b);
+                b.Click += (s, e) => { if (FocusedView is ColumnView v) { if (t == "|<") v.MoveFirst(); else if (t == "<") v.MovePrev(); else if (t == ">") v.MoveNext(); else v.MoveLast(); } };
+            }
+            navPanel.Controls.Add(navLabel); navLabel.BringToFront();
+            FindBox.TextChanged += (s, e) => (MainView as ColumnView)?.ApplyFindFilter(FindBox.Text);
+            Table.CurrentCellChanged += (s, e) => View?.UiCurrentCell();
+            Table.CellBeginEdit += (s, e) => { if (View != null && !View.UiBeginEdit(e.RowIndex, e.ColumnIndex)) e.Cancel = true; };
+            Table.EditingControlShowing += (s, e) => View?.UiShownEditor();
+            Table.CellEndEdit += (s, e) => View?.UiEdited(e.RowIndex, e.ColumnIndex);
+            Table.CurrentCellDirtyStateChanged += (s, e) => { if (Table.CurrentCell is DataGridViewCheckBoxCell) Table.CommitEdit(DataGridViewDataErrorContexts.Commit); };
+            Table.CellValueChanged += (s, e) => { if (Table.CurrentCell is DataGridViewCheckBoxCell && !Table.IsCurrentCellInEditMode) View?.UiEdited(e.RowIndex, e.ColumnIndex); };
+            Table.DataError += (s, e) => e.ThrowException = false;
+            Table.ColumnHeaderMouseClick += (s, e) => View?.UiHeaderClick(e.ColumnIndex, e);
+            Table.ColumnWidthChanged += (s, e) => View?.UiColumnWidth(e.Column.Index, e.Column.Width);
+            Table.CellMouseClick += (s, e) => { if (e.RowIndex >= 0) View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e)); };
+            Table.Click += (s, e) => View?.RaiseClick();
+            Table.DoubleClick += (s, e) => View?.RaiseDoubleClick();
+            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Delete && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows == DefaultBoolean.True && !Table.IsCurrentCellInEditMode) v.DeleteSelectedRows(); };
+            Table.KeyUp += (s, e) => View?.RaiseKeyUp(e);
+            Table.KeyPress += (s, e) => View?.RaiseKeyPress(e);
+            Table.MouseDown += (s, e) => View?.RaiseMouse(0, Outer(e));
+            Table.MouseUp += (s, e) => View?.RaiseMouse(1, Outer(e));
+            Table.MouseMove += (s, e) => View?.RaiseMouse(2, Outer(e));
+            Table.MouseWheel += (s, e) => View?.RaiseMouse(3, Outer(e));
+            Table.Enter += (s, e) => View?.RaiseFocus(true);
+            Table.Leave += (s, e) => View?.RaiseFocus(false);
+        }
+        ColumnView View => mainView as ColumnView;
+        MouseEventArgs Outer(MouseEventArgs e) { var p = PointToClient(Table.PointToScreen(e.Location)); return new MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta); }
+
+        [DefaultValue(null)] public object DataSource { get => dataSource; set { dataSource = value; (mainView as ColumnView)?.DataChanged(true); } }
+        public string DataMember { get => dataMember; set { dataMember = value ?? ""; (mainView as ColumnView)?.DataChanged(true); } }
+        public BaseView MainView { get => mainView; set { mainView = value; if (value != null) { value.GridControl = this; if (!ViewCollection.Contains(value)) ViewCollection.Add(value); (value as ColumnView)?.DataChanged(true); } } }
+        public BaseView FocusedView { get => mainView; set { } }
+        public BaseView DefaultView => mainView;
+        public List<BaseView> Views => ViewCollection;
+        public ViewRepository ViewCollection { get; } = new ViewRepository();
+        public RepositoryItemList RepositoryItems { get; } = new RepositoryItemList();
+        public GridLevelNode LevelTree { get; } = new GridLevelNode();
+        public GridNavigator EmbeddedNavigator { get; } = new GridNavigator();
+        public bool UseEmbeddedNavigator { get => useNav; set { useNav = value; navPanel.Visible = value; } }
+        public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
+        public object MenuManager { get; set; }
+        public bool ShowOnlyPredefinedDetails { get; set; }
+        public bool IsPrintingAvailable => true;
+        public new ControlCollection Controls => base.Controls;
+
+        internal void UpdateNavigator(int pos, int count)
+        {
+            var fmt = string.IsNullOrEmpty(EmbeddedNavigator.TextStringFormat) ? "{0} / {1}" : EmbeddedNavigator.TextStringFormat;
+            navLabel.Text = string.Format(fmt, pos + 1, count);
+        }
+        public void BeginInit() { }
+        public void EndInit() { (mainView as ColumnView)?.DataChanged(false); }
+        public void BeginUpdate() { } public void EndUpdate() { RefreshDataSource(); }
+        public void ForceInitialize() => (mainView as ColumnView)?.EnsureRows();
+        public void RefreshDataSource() => (mainView as ColumnView)?.DataChanged(false);
+        public void ShowPrintPreview() => mainView?.ShowPrintPreview();
+        public void ShowRibbonPrintPreview() => mainView?.ShowPrintPreview();
+        public void Print() => mainView?.Print();
+        public void ExportToXlsx(string path) => mainView?.ExportToXlsx(path);
+        public void ExportToXlsx(string path, object options) => mainView?.ExportToXlsx(path);
+        public void ExportToXls(string path) => mainView?.ExportToXls(path);
+        public void ExportToXls(string path, object options) => mainView?.ExportToXls(path);
+        public void ExportToPdf(string path) => mainView?.ExportToPdf(path);
+        public void ExportToHtml(string path) => mainView?.ExportToHtml(path);
+        public void ExportToCsv(string path) => mainView?.ExportToCsv(path);
+        public void ExportToText(string path) => mainView?.ExportToText(path);
+        public void ExportToDocx(string path) => mainView?.ExportToDocx(path);
+        public void ExportToRtf(string path) => mainView?.ExportToRtf(path);
+
+        public class ViewRepository : List<BaseView> { internal ViewRepository() { } public void AddRange(BaseView[] views) => base.AddRange(views); }
+    }
+
+    public class RepositoryItemList : List<RepositoryItem> { public void AddRange(RepositoryItem[] items) => base.AddRange(items); }
+
+    public class NavigatorButton { public bool Visible { get; set; } = true; public bool Enabled { get; set; } = true; public string Hint { get; set; } }
+    public class NavigatorButtons
+    {
+        public readonly NavigatorButton First = new NavigatorButton(), Prev = new NavigatorButton(), Next = new NavigatorButton(), Last = new NavigatorButton(), Append = new NavigatorButton(), Remove = new NavigatorButton(),
+            Edit = new NavigatorButton(), EndEdit = new NavigatorButton(), CancelEdit = new NavigatorButton(), NextPage = new NavigatorButton(), PrevPage = new NavigatorButton();
+    }
+    public class GridNavigator
+    {
+        public NavigatorButtons Buttons { get; } = new NavigatorButtons();
+        public string TextStringFormat { get; set; }
+        public Padding Margin { get; set; }
+        public DevExpress.XtraEditors.Controls.BorderStyles ButtonStyle { get; set; }
+        public bool AllowDrop { get; set; }
+    }
+
+    public class GridLevelNode
+    {
+        public GridLevelNode() { }
+        public string RelationName { get; set; }
+        public BaseView LevelTemplate { get; set; }
+        public GridLevelNodeCollection Nodes { get; } = new GridLevelNodeCollection();
+    }
+    public class GridLevelNodeCollection : List<GridLevelNode> { public void AddRange(GridLevelNode[] n) => base.AddRange(n); public GridLevelNode Add(string relation, BaseView view) { var n = new GridLevelNode { RelationName = relation, LevelTemplate = view }; Add(n); return n; } }
+
+    public class GridSplitContainer : SplitContainer, ISupportInitialize
+    {
+        GridControl grid;
+        public GridControl Grid { get => grid; set { grid = value; if (value != null) { value.Dock = DockStyle.Fill; Panel1.Controls.Add(value); Panel2Collapsed = true; } } }
+        public void Initialize() { }
+        public void BeginInit() { } public void EndInit() { }
+    }
+
+    public enum SummaryMode { AllRows, Selection, Mixed }
+
+    public class GridSummaryItem
+    {
+        public GridSummaryItem() { }
+        public GridSummaryItem(SummaryItemType type, string field, string format) { SummaryType = type; FieldName = field; DisplayFormat = format; }
+        public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
+        public string FieldName { get; set; } = "";
+        public string DisplayFormat { get; set; } = "";
+        public object Tag { get; set; }
+        public SummaryMode Mode { get; set; }
+        public object SummaryValue { get; internal set; }
+        public string ShowInGroupColumnFooterName { get; set; }
+        public virtual string GetDisplayText(object value, bool _ = false)
+        {
+            if (SummaryType == SummaryItemType.None || SummaryType == SummaryItemType.Custom && value == null) return "";
+            var f = string.IsNullOrEmpty(DisplayFormat) ? "{0}" : DisplayFormat.Contains("{") ? DisplayFormat : "{0:" + DisplayFormat + "}";
+            try { return string.Format(f, value); } catch (FormatException) { return Convert.ToString(value); }
+        }
+        internal object Calculate(ColumnView view, IList<int> rows, bool total)
+        {
+            if (SummaryType == SummaryItemType.Custom)
+            {
+                var e = new CustomSummaryEventArgs { Item = this, IsTotalSummary = total, SummaryProcess = CustomSummaryProcess.Start };
+                view.OnCustomSummary(e);
+                e.SummaryProcess = CustomSummaryProcess.Calculate;
+                foreach (var r in rows) { e.RowHandle = r; e.FieldValue = string.IsNullOrEmpty(FieldName) ? null : view.GetRowCellValue(r, FieldName); view.OnCustomSummary(e); }
+                e.SummaryProcess = CustomSummaryProcess.Finalize; view.OnCustomSummary(e);
+                return e.TotalValue;
+            }
+            if (SummaryType == SummaryItemType.Count) return string.IsNullOrEmpty(FieldName) ? rows.Count : rows.Count(r => !IsNull(view.GetRowCellValue(r, FieldName)));
+            if (SummaryType == SummaryItemType.None || string.IsNullOrEmpty(FieldName)) return null;
+            var vals = rows.Select(r => view.GetRowCellValue(r, FieldName)).Where(v => !IsNull(v)).ToList();
+            if (SummaryType == SummaryItemType.Min || SummaryType == SummaryItemType.Max)
+            {
+                if (vals.Count == 0) return null;
+                var s = vals.OrderBy(v => v, Comparer<object>.Create((a, b) => Comparer.Default.Compare(a, b))).ToList();
+                return SummaryType == SummaryItemType.Min ? s[0] : s[s.Count - 1];
+            }
+            decimal sum = 0; int n = 0;
+            foreach (var v in vals) { try { sum += Convert.ToDecimal(v); n++; } catch (Exception) { } }
+            return SummaryType == SummaryItemType.Sum ? sum : n == 0 ? (object)null : sum / n;
+        }
+        static bool IsNull(object v) => v == null || v is DBNull;
+    }
+
+    public class GridColumnSummaryItem : GridSummaryItem
+    {
+        public GridColumnSummaryItem() { }
+        public GridColumnSummaryItem(SummaryItemType type) { SummaryType = type; }
+        public GridColumnSummaryItem(SummaryItemType type, string field, string format) : base(type, field, format) { }
+        public GridColumnSummaryItem(SummaryItemType type, string field, string format, object tag) : base(type, field, format) { Tag = tag; }
+        public GridColumn Column { get; internal set; }
+        public string SummaryText => GetDisplayText(SummaryValue);
+    }
+
+    public class GridGroupSummaryItem : GridSummaryItem
+    {
+        public GridGroupSummaryItem() { }
+        public GridGroupSummaryItem(SummaryItemType type, string field, GridColumn showInColumn, string format) : base(type, field, format) { ShowInGroupColumnFooter = showInColumn; }
+        public GridColumn ShowInGroupColumnFooter { get; set; }
+    }
+
+    public class GridSummaryItemCollection : List<GridSummaryItem>
+    {
+        public void AddRange(GridSummaryItem[] items) => base.AddRange(items);
+        public GridSummaryItem Add(SummaryItemType type, string field) { var i = new GridSummaryItem(type, field, ""); Add(i); return i; }
+    }
+    public class GridGroupSummaryItemCollection : GridSummaryItemCollection
+    {
+        public GridGroupSummaryItem Add(SummaryItemType type, string field, GridColumn col, string format) { var i = new GridGroupSummaryItem(type, field, col, format); Add(i); return i; }
+    }
+}
