@@ -981,12 +981,12 @@ namespace C1.Win.C1FlexGrid
         public void SaveExcel(string file) => SaveExcel(file, null, FileFlags.None);
         public void SaveExcel(string file, FileFlags flags) => SaveExcel(file, null, flags);
         public void SaveExcel(string file, string sheet) => SaveExcel(file, sheet, FileFlags.None);
-        public void SaveExcel(string file, string sheet, FileFlags flags) => Excel.Save(this, file, sheet, flags);
+        public void SaveExcel(string file, string sheet, FileFlags flags) => XlFile.Save(this, file, sheet, flags);
         public void LoadExcel(string file) => LoadExcel(file, null, FileFlags.None);
         public void LoadExcel(string file, FileFlags flags) => LoadExcel(file, null, flags);
         public void LoadExcel(string file, string sheet) => LoadExcel(file, sheet, FileFlags.None);
-        public void LoadExcel(string file, string sheet, FileFlags flags) => FillFrom(Excel.Load(file, sheet), true);
-        public string[] LoadExcelSheetNames(string file) => Excel.SheetNames(file);
+        public void LoadExcel(string file, string sheet, FileFlags flags) => FillFrom(XlFile.Load(file, sheet), true);
+        public string[] LoadExcelSheetNames(string file) => XlFile.SheetNames(file);
 
         // ---- printing: the visible cells as a text page
         public PrintDocumentGridSettings PrintParameters { get; } = new PrintDocumentGridSettings();
@@ -1025,7 +1025,7 @@ namespace C1.Win.C1FlexGrid
     }
 
     // Excel files through NPOI.
-    internal static class Excel
+    internal static class XlFile
     {
         static NPOI.SS.UserModel.IWorkbook Open(string file)
         {
