@@ -24,8 +24,8 @@ Partial Friend Class frmCatAcc
     Private Sub dgList_AfterEdit(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles dgList.AfterEdit
         On Error Resume Next
         If e.Col = 2 Then
-            If Len(Trim(dgList.ColumnCollection(3).Caption)) = 0 Or Len(dgList.ColumnCollection(2).Caption) > 4 Then
-                dgList.ColumnCollection(2).Caption = AstCode
+            If Len(Trim(dgList.Item(e.Row, 3))) = 0 Or Len(dgList.Item(e.Row, 2)) > 4 Then
+                dgList.Item(e.Row, 2) = AstCode
             End If
             If Err.Number = 6160 Then
                 Err.Clear()
@@ -41,7 +41,7 @@ Partial Friend Class frmCatAcc
     Private Sub dgList_BeforeEdit(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles dgList.BeforeEdit
         On Error Resume Next
         If e.Col = 2 Then
-            AstCode = dgList.ColumnCollection(2).Caption
+            AstCode = dgList.Item(e.Row, 2)
             If Err.Number = 6160 Then
                 AstCode = ""
                 Err.Clear()

@@ -246,7 +246,7 @@ Partial Public Class frmGoodInOut
             ' Picks documents whose IdBaseRD points at this document's RD_UID, meaning documents
             ' built on the current one.
             Cmd = " select Distinct   RD.idRD 	From	GoodRecDlvV		GV  Join  ( 	Select	Distinct	FinancYear , TypeNo , RDNo , RDType , RecDlvTypeDsc , IdBaseRD , strDate, InvCode , AutoDocNo , UserCode, idRD 		From	GoodRecDlvV	  )			RD 	 On	GV.RD_UID	=	RD.IdBaseRD 	Where	GV.TypeNo	= " & dcmTypeNo.SelectedValue & "	And	GV.RDType	= " & varRdType & "	And	GV.FinancYear	= '" & mseFinancYear.Text.Replace("'", "''") & "'" & "	And	GV.RDNo	=	Isnull( " & SqlLiteral(mseRDNo.Text) & ", GV.RDNo ) " &
-                                  "            And	GV.InvCode	=	Isnull( " & dcmInvCode.SelectedValue & ", GV.idRD ) "
+                                  "            And	GV.InvCode	=	Isnull( " & dcmInvCode.SelectedValue & ", GV.InvCode ) "
 
             Fnd = SQLLib.SelectX(Cmd)
             ' When nothing refers to this document, one row is still returned. It has an empty

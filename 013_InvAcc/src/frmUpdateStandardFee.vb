@@ -768,6 +768,7 @@ err_:
 
 		If Not JMPUB.Tools.MenuAccess(0, 0, 110) Then Exit Sub
 		Pub1.SystemID = 3
+		Call New frmStandardFee().outcall(Me, Val(Pub1.objYear.Financyear), Me.fglist.TextMatrix(Me.fglist.Row, clGoodCode))
 
 		Exit Sub
 err_:
