@@ -106,7 +106,7 @@ CREATE TABLE z_reportolap (
     UserCode int NOT NULL,
     SavedTime nvarchar(30) NULL,
     Saveddate nvarchar(10) NULL,
-    Data nvarchar(max) NULL
+    Data nvarchar(4000) NULL
 )
 GO
 -- Parameter grid of frmReportGenerator: 1 row no., 2 caption, 3 operator, 4-5 values, 6-7 sort, 9 field id,
@@ -226,7 +226,7 @@ BEGIN
         SET @m = (@d - 186) / 30 + 7
         SET @d = (@d - 186) % 30 + 1
     END
-    RETURN CAST(@y AS nvarchar(4)) + '/' + RIGHT('0' + CAST(@m AS nvarchar(2)), 2) + '/' + RIGHT('0' + CAST(@d AS nvarchar(2)), 2)
+    RETURN CAST(@y AS nvarchar(4)) + CASE WHEN @m < 10 THEN '/0' ELSE '/' END + CAST(@m AS nvarchar(2)) + CASE WHEN @d < 10 THEN '/0' ELSE '/' END + CAST(@d AS nvarchar(2))
 END
 GO
 -- Tables read by the code search that no earlier script makes.
@@ -245,19 +245,40 @@ GO
 IF OBJECT_ID('GoodCategory') IS NULL
 CREATE TABLE GoodCategory (CatCode int NOT NULL PRIMARY KEY, CatName nvarchar(200) NOT NULL, CatType smallint NULL)
 GO
+-- Activity/cost-center detail accounts for search code 11 (the search reads its query into a varchar(100)).
+CREATE VIEW A_vwDetailCostCenter
+AS
+SELECT D.DetailAccCode AS SCode, D.DetailAccDesc AS SName FROM A_DetailAccIdent D JOIN A_DetailClass C ON D.DetailClass = C.ClassCode WHERE C.ClassType IN (7,14,4)
+GO
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (1, N'عددی')
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (2, N'متنی')
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (3, N'بلی/خیر')
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (4, N'تاریخ')
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (5, N'تاریخ متنی')
 GO
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES
- (1, 1, N'مساوی', '=', 1), (2, 1, N'مخالف', '<>', 1), (3, 1, N'بزرگتر از', '>', 1), (4, 1, N'کوچکتر از', '<', 1),
- (5, 1, N'بزرگتر یا مساوی', '>=', 1), (6, 1, N'کوچکتر یا مساوی', '<=', 1), (7, 1, N'بین', 'BETWEEN', 2),
- (1, 2, N'مساوی', '=', 1), (2, 2, N'مخالف', '<>', 1), (8, 2, N'شامل', 'LIKE', 1),
- (1, 3, N'مساوی', '=', 1),
- (1, 4, N'مساوی', '=', 1), (3, 4, N'بعد از', '>', 1), (4, 4, N'قبل از', '<', 1), (5, 4, N'از تاریخ', '>=', 1), (6, 4, N'تا تاریخ', '<=', 1), (7, 4, N'بین', 'BETWEEN', 2),
- (1, 5, N'مساوی', '=', 1), (3, 5, N'بعد از', '>', 1), (4, 5, N'قبل از', '<', 1), (5, 5, N'از تاریخ', '>=', 1), (6, 5, N'تا تاریخ', '<=', 1), (7, 5, N'بین', 'BETWEEN', 2)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 1, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (2, 1, N'مخالف', '<>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (3, 1, N'بزرگتر از', '>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (4, 1, N'کوچکتر از', '<', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (5, 1, N'بزرگتر یا مساوی', '>=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (6, 1, N'کوچکتر یا مساوی', '<=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (7, 1, N'بین', 'BETWEEN', 2)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 2, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (2, 2, N'مخالف', '<>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (8, 2, N'شامل', 'LIKE', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 3, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 4, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (3, 4, N'بعد از', '>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (4, 4, N'قبل از', '<', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (5, 4, N'از تاریخ', '>=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (6, 4, N'تا تاریخ', '<=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (7, 4, N'بین', 'BETWEEN', 2)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 5, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (3, 5, N'بعد از', '>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (4, 5, N'قبل از', '<', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (5, 5, N'از تاریخ', '>=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (6, 5, N'تا تاریخ', '<=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (7, 5, N'بین', 'BETWEEN', 2)
 GO
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (1, N'جستجوي كل', 'SELECT TotalAccCode AS SCode, TotalAccDesc AS SName FROM A_TotalAccIdent')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (2, N'جستجوي معين', 'SELECT AstAccCode AS SCode, AstAccDesc AS SName FROM A_AstAccIdent')
@@ -267,46 +288,69 @@ INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (6, N'ج�
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (8, N'جستجوي منبع', 'SELECT RPID AS SCode, RPDsc AS SName FROM RecPayType WHERE RPCode = 1')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (9, N'جستجوي مصرف', 'SELECT RPID AS SCode, RPDsc AS SName FROM RecPayType WHERE RPCode = 2')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (10, N'جستجوي پرسنل', 'SELECT PCode AS SCode, LName AS SName FROM P_Personel')
-INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (11, N'جستجوی فعالیت/مراکز هزینه', 'SELECT D.DetailAccCode AS SCode, D.DetailAccDesc AS SName FROM A_DetailAccIdent D JOIN A_DetailClass C ON D.DetailClass = C.ClassCode WHERE C.ClassType IN (7,14,4)')
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (11, N'جستجوی فعالیت/مراکز هزینه', 'SELECT SCode, SName FROM A_vwDetailCostCenter')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (12, N'جستجوی شغل', 'SELECT JobCode AS SCode, JobDesc AS SName FROM P_vwJobs')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (13, N'جستجوی واحد', 'SELECT DepCode AS SCode, DepDesc AS SName FROM P_Chart')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (14, N'جستجوی سمت', 'SELECT idBase AS SCode, BaseDesc AS SName FROM P_Base WHERE BaseType = 22')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (15, N'جستجوی اموال', 'SELECT AssetNo AS SCode, AssetName AS SName FROM Ast_Asset')
 GO
 -- Reports the parts open by number (filter screens: the caller runs the returned SELECT) and the report tree of InvAcc.
-INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES
- (303, N'تعيين محدوده حركت روي اسناد', NULL, '------', 'GoodRecDlvV', 2, 1, 0, 0, N'فیلتر رسید و حواله'),
- (305, N'تعيين محدوده ارزيابيها', NULL, '------', 'Ina_vuAdjustDocControl', 2, 1, 0, 0, N'فیلتر كنترل اسناد ارزيابي'),
- (306, N'انتخاب محدوده اسناد حسابداري انبار', NULL, '------', 'Ina_vuDocItemsBasedRD', 2, 1, 0, 0, N'فیلتر اسناد رسید و حواله'),
- (307, N'محدوده اسناد صورتحساب', NULL, '------', 'Ina_vuDocItemsBasedFact', 2, 1, 0, 0, N'فیلتر اسناد صورتحساب'),
- (313, N'اعمال فيلتر براي شمارش انبارگرداني', NULL, '------', 'dbo.Inv_fnINVVerify', 2, 2, 0, 0, N'فیلتر شمارش انبارگرداني'),
- (503001, N'فهرست كالاها', NULL, '\..\Indiv\', 'Good', 0, 1, 0, 0, N'كالاها با طبقه و واحد'),
- (503002, N'فهرست انبارها', NULL, '\..\Indiv\', 'Inventory', 0, 1, 0, 0, N'انبارها و تفصيل آنها')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (303, N'تعيين محدوده حركت روي اسناد', NULL, '------', 'GoodRecDlvV', 2, 1, 0, 0, N'فیلتر رسید و حواله')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (305, N'تعيين محدوده ارزيابيها', NULL, '------', 'Ina_vuAdjustDocControl', 2, 1, 0, 0, N'فیلتر كنترل اسناد ارزيابي')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (306, N'انتخاب محدوده اسناد حسابداري انبار', NULL, '------', 'Ina_vuDocItemsBasedRD', 2, 1, 0, 0, N'فیلتر اسناد رسید و حواله')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (307, N'محدوده اسناد صورتحساب', NULL, '------', 'Ina_vuDocItemsBasedFact', 2, 1, 0, 0, N'فیلتر اسناد صورتحساب')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (313, N'اعمال فيلتر براي شمارش انبارگرداني', NULL, '------', 'dbo.Inv_fnINVVerify', 2, 2, 0, 0, N'فیلتر شمارش انبارگرداني')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (503001, N'فهرست كالاها', NULL, '\..\Indiv\', 'Good', 0, 1, 0, 0, N'كالاها با طبقه و واحد')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (503002, N'فهرست انبارها', NULL, '\..\Indiv\', 'Inventory', 0, 1, 0, 0, N'انبارها و تفصيل آنها')
 GO
-INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES
- (303, 1, 'RDType', N'نوع (رسید/حواله)', 1, 1, 1, NULL), (303, 2, 'TypeNo', N'نوع سند', 1, 1, 1, NULL),
- (303, 3, 'FinancYear', N'سال مالي', 2, 1, 1, NULL), (303, 4, 'InvCode', N'كد انبار', 1, 1, 1, NULL),
- (303, 5, 'RDNo', N'شماره', 1, 7, 1, NULL), (303, 6, 'strDate', N'تاريخ', 5, 7, 1, NULL),
- (303, 7, 'GoodCode', N'كد كالا', 2, 1, 1, 4), (303, 8, 'UserCode', N'كاربر', 1, 1, 1, NULL), (303, 9, 'idRD', N'شناسه سند', 1, 1, 1, NULL),
- (305, 1, 'FinancYear', N'سال مالي', 2, 1, 1, NULL), (305, 2, 'RDType', N'نوع (رسید/حواله)', 1, 1, 1, NULL),
- (305, 3, 'InvCode', N'كد انبار', 1, 1, 1, NULL), (305, 4, 'TypeNo', N'نوع سند', 1, 1, 1, NULL), (305, 5, 'RDNo', N'شماره', 1, 7, 1, NULL),
- (306, 1, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL), (306, 2, 'InvCode', N'كد انبار', 1, 1, 1, NULL),
- (306, 3, 'RDNo', N'شماره رسید/حواله', 1, 7, 1, NULL), (306, 4, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3),
- (307, 1, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL), (307, 2, 'TypeNo', N'نوع صورتحساب', 1, 1, 1, NULL),
- (307, 3, 'FactNo', N'شماره صورتحساب', 1, 7, 1, NULL), (307, 4, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3), (307, 5, 'TGCode', N'گروه', 1, 1, 1, NULL),
- (313, 1, '@FinancYear', N'سال مالي', 2, 1, 2, NULL), (313, 2, '@Month', N'ماه', 1, 1, 2, NULL),
- (313, 3, '@InvCode', N'انبار', 1, 1, 2, NULL), (313, 4, '@GoodCode', N'كد كالا', 2, 1, 2, 4), (313, 5, '@BatchFlag', N'سري ساخت', 1, 1, 2, NULL),
- (503001, 1, 'GoodCode', N'كد كالا', 2, 1, 1, 4), (503001, 2, 'GoodName', N'نام كالا', 2, 8, 1, NULL),
- (503001, 3, 'CatCode', N'طبقه', 1, 1, 1, NULL), (503001, 4, 'CountUnit', N'واحد', 2, 1, 1, NULL),
- (503002, 1, 'InvCode', N'كد انبار', 1, 1, 1, NULL), (503002, 2, 'InvName', N'نام انبار', 2, 8, 1, NULL), (503002, 3, 'DetailCode', N'كد تفصيل', 1, 1, 1, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 1, 'RDType', N'نوع (رسید/حواله)', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 2, 'TypeNo', N'نوع سند', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 3, 'FinancYear', N'سال مالي', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 4, 'InvCode', N'كد انبار', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 5, 'RDNo', N'شماره', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 6, 'strDate', N'تاريخ', 5, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 7, 'GoodCode', N'كد كالا', 2, 1, 1, 4)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 8, 'UserCode', N'كاربر', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (303, 9, 'idRD', N'شناسه سند', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (305, 1, 'FinancYear', N'سال مالي', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (305, 2, 'RDType', N'نوع (رسید/حواله)', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (305, 3, 'InvCode', N'كد انبار', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (305, 4, 'TypeNo', N'نوع سند', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (305, 5, 'RDNo', N'شماره', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (306, 1, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (306, 2, 'InvCode', N'كد انبار', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (306, 3, 'RDNo', N'شماره رسید/حواله', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (306, 4, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (307, 1, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (307, 2, 'TypeNo', N'نوع صورتحساب', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (307, 3, 'FactNo', N'شماره صورتحساب', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (307, 4, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (307, 5, 'TGCode', N'گروه', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (313, 1, '@FinancYear', N'سال مالي', 2, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (313, 2, '@Month', N'ماه', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (313, 3, '@InvCode', N'انبار', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (313, 4, '@GoodCode', N'كد كالا', 2, 1, 2, 4)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (313, 5, '@BatchFlag', N'سري ساخت', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503001, 1, 'GoodCode', N'كد كالا', 2, 1, 1, 4)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503001, 2, 'GoodName', N'نام كالا', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503001, 3, 'CatCode', N'طبقه', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503001, 4, 'CountUnit', N'واحد', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503002, 1, 'InvCode', N'كد انبار', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503002, 2, 'InvName', N'نام انبار', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (503002, 3, 'DetailCode', N'كد تفصيل', 1, 1, 1, 3)
 GO
 INSERT INTO Z_ReportFieldName (fieldName, persianName, typeId, translated)
 SELECT fieldName, MIN(persianName), MIN(typeId), 1 FROM Z_ReportField WHERE fieldName NOT LIKE '@%' GROUP BY fieldName
 GO
 INSERT INTO Z_ReportGroup (groupId, parentId, name, systemId, GroupOrder) VALUES (1, NULL, N'گزارشهاي پايه', 3, 1)
-INSERT INTO Z_ReportInGroup (groupId, reportId, ReportOrder) VALUES (1, 503001, 1), (1, 503002, 2)
-INSERT INTO Z_ReportSys (reportId, systemId) VALUES (503001, 3), (503002, 3)
-INSERT INTO z_operation (reportId, OpCode) VALUES (503001, 9503001), (503002, 9503002)
-INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 9503001, N'فهرست كالاها'), (3, 9503002, N'فهرست انبارها')
-INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9503001, 3, 1, 1), (9503002, 3, 1, 1)
+INSERT INTO Z_ReportInGroup (groupId, reportId, ReportOrder) VALUES (1, 503001, 1)
+INSERT INTO Z_ReportInGroup (groupId, reportId, ReportOrder) VALUES (1, 503002, 2)
+INSERT INTO Z_ReportSys (reportId, systemId) VALUES (503001, 3)
+INSERT INTO Z_ReportSys (reportId, systemId) VALUES (503002, 3)
+INSERT INTO z_operation (reportId, OpCode) VALUES (503001, 9503001)
+INSERT INTO z_operation (reportId, OpCode) VALUES (503002, 9503002)
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 9503001, N'فهرست كالاها')
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 9503002, N'فهرست انبارها')
+INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9503001, 3, 1, 1)
+INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9503002, 3, 1, 1)
 GO
