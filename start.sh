@@ -25,9 +25,7 @@ ODBC="$REPO/run/odbc"
 DRV=/usr/lib/x86_64-linux-gnu/odbc
 {
   printf '[SQLite3]\nDescription=SQLite3 ODBC Driver\nDriver=%s/libsqlite3odbc.so\n\n' "$DRV"
-  if [ -f "$DRV/libtdsodbc.so" ]; then
-    printf '[SQL Server]\nDescription=FreeTDS\nDriver=%s/libtdsodbc.so\n\n' "$DRV"
-  fi
+  cat "$REPO/stubs/SqlServer/odbcinst.ini"
 } >"$ODBC/odbcinst.ini"
 printf '[JMODBC]\nDriver=SQL Server\nServer=127.0.0.1\nPort=%s\nDatabase=misdb\nTDS_Version=7.3\n' "$PORT" >"$ODBC/odbc.ini"
 export ODBCSYSINI="$ODBC" ODBCINI="$ODBC/odbc.ini" JMPUB_CONFIG_DRIVER="${JMPUB_CONFIG_DRIVER:-SQLite3}"

@@ -88,6 +88,18 @@ BEGIN
     RETURN @Result
 END
 GO
+-- A user's saved window position per screen (OpCode is the screen's menu code in its Tag).
+CREATE TABLE Z_LoadFormByProfile (
+    OpCode int NOT NULL,
+    SysCode smallint NOT NULL,
+    UserCode int NOT NULL,
+    xleft int NOT NULL,
+    xtop int NOT NULL,
+    xwidth int NOT NULL,
+    xheight int NOT NULL,
+    PRIMARY KEY (OpCode, SysCode, UserCode)
+)
+GO
 CREATE TABLE Z_Config (
     CompanyName nvarchar(200) NULL,
     CompanyShareType nvarchar(50) NULL,
@@ -123,8 +135,8 @@ CREATE TABLE Z_Config (
     MyDocChap nvarchar(100) NULL,
     LcnBarcodeSize nvarchar(20) NULL,
     LcnBarcodeClientSize nvarchar(20) NULL,
-    Arm1 varbinary(max) NULL,
-    Arm2 varbinary(max) NULL
+    Arm1 image NULL,
+    Arm2 image NULL
 )
 GO
 CREATE TABLE A_FinancYearInf (
@@ -237,8 +249,8 @@ CREATE TABLE Z_Dashboards (
     DashboardName nvarchar(200) NULL,
     SysCode smallint NULL,
     OrderNo int NULL,
-    Query nvarchar(max) NULL,
-    Dashboard nvarchar(max) NULL
+    Query ntext NULL,
+    Dashboard ntext NULL
 )
 GO
 -- @QueryOnly = 1 replaces only the stored query of a dashboard; otherwise the row is written whole.
