@@ -2,6 +2,8 @@
 Imports JMPUB
 Imports InvAcc
 
+<Assembly: System.Reflection.AssemblyVersion("1.0.0.0")>
+
 Module Program
     <STAThread>
     Sub Main()
