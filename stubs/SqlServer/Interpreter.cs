@@ -31,7 +31,7 @@ enum Flow { Normal, Break, Continue, Return }
 
 class Engine
 {
-    public string DbName, User;
+    public string DbName, User; readonly string loginDb;
     SqliteConnection cn;
     readonly Translator tr;
     Frame frame = new();
@@ -46,7 +46,7 @@ class Engine
 
     public Engine(string db, string user)
     {
-        User = user; tr = new Translator(this);
+        User = user; tr = new Translator(this); loginDb = db;
         Open(db);
     }
 
@@ -90,7 +90,9 @@ class Engine
 
     void Exec(string sql)
     {
-        using var c = cn.CreateCommand(); c.CommandText = sql; c.ExecuteNonQuery();
+        Program.Trace("  sqlite: " + sql);
+        using var c = cn.CreateCommand(); c.CommandText = sql;
+        try { c.ExecuteNonQuery(); } catch (SqliteException e) { throw Map(e, sql); }
     }
     object Scalar(string sql, params (string, object)[] ps)
     {
@@ -161,6 +163,10 @@ class Engine
             }
             else
             {
+                string tv = r.TableVar + "_" + (++tempSeq);
+                f.TableVars[r.TableVar] = tv;
+                Exec($"CREATE TEMP TABLE {Translator.Quote(tv)} {TableBody(r.T, r.ColsA, r.ColsB, out _)}");
+                f.Temps.Add(tv);
                 RunStmts(r.Body, new Output(new TdsWriter(), null));
                 Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS SELECT * FROM {Translator.Quote(f.TableVars[r.TableVar])}", new Translated(), false);
             }
@@ -259,7 +265,9 @@ class Engine
     void RunBatchCore(string sql, Frame f, Output o)
     {
         var ts = Lexer.Lex(sql);
-        var stmts = new Parser(ts).Block(true);
+        List<Stmt> stmts;
+        try { stmts = new Parser(ts).Block(true); }
+        catch (ArgumentOutOfRangeException) { throw new SqlError(102, "Incorrect syntax near the end of the batch."); }
         var keep = frame; var keepOut = output; frame = f; output = o;
         try { RunStmts(stmts, o); }
         finally { foreach (var tv in f.TableVars.Values) f.Temps.Add(tv); DropTemps(f); frame = keep; output = keepOut; }
@@ -283,8 +291,8 @@ class Engine
             {
                 case "sp_executesql":
                     {
-                        foreach (var p in ps.Skip(2)) { f.Vars[p.Name] = p.Value; }
-                        Typed(f, ps.Count > 1 ? Conv.ToStr(ps[1].Value) : null);
+                        var dn = Typed(f, ps.Count > 1 ? Conv.ToStr(ps[1].Value) : null);
+                        for (int i = 2; i < ps.Count; i++) { if (ps[i].Name == "" && i - 2 < dn.Count) ps[i].Name = dn[i - 2]; f.Vars[ps[i].Name] = ps[i].Value; }
                         o.Depth = 1;
                         RunBatchCore(Conv.ToStr(ps[0].Value) ?? "", f, o);
                         o.Depth = 0;
@@ -320,17 +328,19 @@ class Engine
         RunBatchCore(sql, f, o);
     }
 
-    static void Typed(Frame f, string decl)
+    static List<string> Typed(Frame f, string decl)
     {
-        if (string.IsNullOrEmpty(decl)) return;
+        var names = new List<string>();
+        if (string.IsNullOrEmpty(decl)) return names;
         var ts = Lexer.Lex(decl);
         for (int i = 0; i < ts.Count; i++)
             if (ts[i].K == K.Var && i + 1 < ts.Count && ts[i + 1].K == K.Word)
             {
                 string ty = ts[i + 1].V;
-                f.Types[ts[i].V] = ty;
+                f.Types[ts[i].V] = ty; names.Add(ts[i].V);
                 if (!f.Vars.ContainsKey(ts[i].V)) f.Vars[ts[i].V] = null;
             }
+        return names;
     }
 
     static string StripName(string n)
@@ -356,11 +366,17 @@ class Engine
     }
 
     // ---- statements ----
+    int tryDepth;
     Flow RunStmts(List<Stmt> ss, Output o)
     {
         foreach (var s in ss)
         {
-            var fl = RunStmt(s, o);
+            Flow fl;
+            try { fl = RunStmt(s, o); }
+            catch (SqlError e) when (tryDepth == 0 && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
+            {
+                lastError = e; o.Error(e); fl = Flow.Normal;
+            }
             if (fl != Flow.Normal) return fl;
         }
         return Flow.Normal;
@@ -387,8 +403,9 @@ class Engine
                 if (s.B > s.A + 1) frame.Ret = Eval(t, s.A + 1, s.B);
                 return Flow.Return;
             case "try":
-                try { return RunStmts(s.Body, o); }
-                catch (SqlError e) { lastError = e; return RunStmt(s.Else, o); }
+                tryDepth++;
+                try { var fl = RunStmts(s.Body, o); tryDepth--; return fl; }
+                catch (Exception e) { tryDepth--; lastError = e as SqlError ?? new SqlError(50000, e.Message); return RunStmt(s.Else, o); }
             case "declare": Declare(t, s.A + 1, s.B); return Flow.Normal;
             case "set": Set(t, s.A + 1, s.B); return Flow.Normal;
             case "exec": case "execute": Execute(t, s.A + 1, s.B, o); return Flow.Normal;
@@ -459,7 +476,7 @@ class Engine
         if (i < b && t[i].IsOp("(")) { int d = 0; do { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--; i++; } while (d > 0 && i < b); }
         return i;
     }
-    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.V));
+    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.Is("max") ? "-1" : x.V));
 
     void Declare(List<Tok> t, int a, int b)
     {
@@ -517,7 +534,7 @@ class Engine
         int k = 0;
         text = System.Text.RegularExpressions.Regex.Replace(text, @"%[-+ 0#]*\d*(?:\.\d+)?[dsiuxX]", m => k < args.Count ? Conv.ToStr(args[k++]) : m.Value);
         if (sev <= 10) { output.Info(text); return; }
-        throw new SqlError(msg is long nn ? (int)nn : 50000, text) { Severity = Math.Min(sev, 18), Proc = frame.Proc };
+        throw new SqlError(msg is long nn ? (int)nn : 50000, text) { Severity = Math.Min(sev, 18), Proc = frame.Proc, Raised = true };
     }
 
     void Cursor(Stmt s)
@@ -585,8 +602,8 @@ class Engine
         if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
         {
             var f = new Frame();
-            foreach (var p in args.Skip(2)) f.Vars[p.name] = p.value;
-            Typed(f, args.Count > 1 ? Conv.ToStr(args[1].value) : null);
+            var dn = Typed(f, args.Count > 1 ? Conv.ToStr(args[1].value) : null);
+            for (int i = 2; i < args.Count; i++) f.Vars[args[i].name != "" ? args[i].name : i - 2 < dn.Count ? dn[i - 2] : "@P" + (i - 1)] = args[i].value;
             var keep = frame; RunBatchCore(Conv.ToStr(args[0].value) ?? "", f, o); frame = keep;
             foreach (var kv in outVars) if (f.Vars.TryGetValue(kv.Key, out var ov)) Assign(kv.Value, ov);
             return;
@@ -900,6 +917,13 @@ class Engine
                 return;
             }
         }
+        if ((first.Is("UPDATE") || first.Is("DELETE")) && JoinedDml(t, a, b) is { } jd)
+        {
+            var rj = Run(jd.sql, jd.q, false);
+            rowCount = Math.Max(0, rj.Affected);
+            if (!noCount) o.Done(rowCount, true);
+            return;
+        }
         var q = tr.Query(t, a, b);
         string sql = q.Sql;
         if (first.Is("INSERT") && !t[a + 1].Is("INTO")) sql = "INSERT INTO" + sql[6..];
@@ -933,6 +957,65 @@ class Engine
             rowCount = Math.Max(0, r.Affected);
             if (!noCount && (first.Is("INSERT") || first.Is("UPDATE") || first.Is("DELETE") || first.Is("MERGE"))) o.Done(rowCount, true);
         }
+    }
+
+    static int TopLevel(List<Tok> t, int from, int to, string kw)
+    {
+        int d = 0, cd = 0;
+        for (int i = from; i < to; i++)
+        {
+            if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+            else if (t[i].Is("CASE")) cd++; else if (t[i].Is("END")) cd--;
+            else if (d == 0 && cd == 0 && t[i].Is(kw)) return i;
+        }
+        return -1;
+    }
+
+    // UPDATE x SET .. FROM .. JOIN .. and DELETE x FROM .. JOIN ..: the target's rows are found by rowid through the joined query.
+    (string sql, Translated q)? JoinedDml(List<Tok> t, int a, int b)
+    {
+        bool upd = t[a].Is("UPDATE");
+        int i = a + 1;
+        if (!upd && t[i].Is("FROM")) i++;
+        var x = t[i];
+        int set = upd ? i + 1 : -1;
+        if (upd && (set >= b || !t[set].Is("SET"))) return null;
+        int from = upd ? TopLevel(t, set + 1, b, "FROM") : i + 1;
+        if (from < 0 || from >= b || !t[from].Is("FROM")) return null;
+        int where = TopLevel(t, from + 1, b, "WHERE"); if (where < 0) where = b;
+        string xn = x.Last, real = null;
+        var q = new Translated();
+        for (int k = from + 1, d = 0; k < where; k++)
+        {
+            if (t[k].IsOp("(")) d++; else if (t[k].IsOp(")")) d--;
+            if (d != 0 || !(t[k].K is K.Name or K.QId or K.Word) || (t[k].K == K.Word && Parser.IsKeyword(t[k].V))) continue;
+            int n = k + 1; if (n < where && t[n].Is("AS")) n++;
+            bool aliased = n < where && (t[n].K == K.QId || (t[n].K == K.Word && !Parser.IsKeyword(t[n].V)));
+            if ((aliased && t[n].V.Equals(xn, StringComparison.OrdinalIgnoreCase)) || (!aliased && t[k].Last.Equals(xn, StringComparison.OrdinalIgnoreCase))) { real = tr.Expr(t, k, k + 1, q); break; }
+        }
+        string xq = Translator.Quote(xn);
+        string fromSql = tr.Expr(t, from + 1, where, q);
+        if (real == null) { real = tr.Expr(t, i, i + 1, q); fromSql = real + " AS " + xq + ", " + fromSql; }
+        string whereSql = where < b ? " WHERE " + tr.Expr(t, where + 1, b, q) : "";
+        if (!upd) return ($"DELETE FROM {real} WHERE rowid IN (SELECT {xq}.rowid FROM {fromSql}{whereSql})", q);
+        var cols = new List<string>(); var vals = new List<string>();
+        foreach (var (p, e) in SplitCommas(t, set + 1, from))
+        {
+            string col = Translator.Quote(t[p].Last), op = t[p + 1].V, v = tr.Expr(t, p + 2, e, q);
+            if (op == "+=") v = $"tsql_add({xq}.{col}, ({v}))"; else if (op == "-=") v = $"{xq}.{col} - ({v})";
+            cols.Add(col); vals.Add(v);
+        }
+        return ($"UPDATE {real} AS {xq} SET {string.Join(", ", cols.Select((c, k) => $"{c} = __u.v{k}"))} FROM (SELECT {xq}.rowid AS __rid, {string.Join(", ", vals.Select((v, k) => $"{v} AS v{k}"))} FROM {fromSql}{whereSql}) AS __u WHERE {xq}.rowid = __u.__rid", q);
+    }
+
+    public void Reset()
+    {
+        if (tranCount > 0) { tranCount = 0; try { Exec("ROLLBACK"); } catch { } }
+        var temps = new List<string>();
+        using (var c = cn.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table'"; using var r = c.ExecuteReader(); while (r.Read()) temps.Add(r.GetString(0)); }
+        foreach (var n in temps) Exec($"DROP TABLE IF EXISTS temp.{Translator.Quote(n)}");
+        noCount = false;
+        if (!DbName.Equals(loginDb, StringComparison.OrdinalIgnoreCase)) Open(loginDb);
     }
 
     // ---- SQLite functions with T-SQL's meaning ----
@@ -993,6 +1076,7 @@ class Engine
         F("tsql_error_state", a => lastError == null ? null : 1L, false);
         F("tsql_error_line", a => (long?)lastError?.Line, false);
         F("tsql_error_procedure", a => lastError?.Proc, false);
+        F("tsql_objectproperty", a => a[0] == null ? null : Scalar("SELECT xtype FROM sysobjects WHERE id = @i", ("@i", a[0])) is string x ? (Conv.ToStr(a[1]).ToLowerInvariant() switch { "isusertable" or "istable" => x == "U", "isview" => x == "V", "isprocedure" => x == "P", "isscalarfunction" => x == "FN", "istablefunction" => x is "IF" or "TF", _ => false } ? 1L : 0L) : null, false);
         F("tsql_object_id", a => S(a[0], s => ObjectId(s)), false);
         F("tsql_ident_current", a => S(a[0], s => Scalar("SELECT seq FROM sqlite_sequence WHERE name = @n", ("@n", s.Split('.')[^1].Trim('[', ']')))), false);
         F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar($"SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);
@@ -1048,6 +1132,7 @@ class Parser
 {
     readonly List<Tok> t; public int P;
     public Parser(List<Tok> ts) { t = ts; }
+    public static bool IsKeyword(string w) => Starters.Contains(w) || w.ToUpperInvariant() is "FROM" or "WHERE" or "JOIN" or "INNER" or "LEFT" or "RIGHT" or "FULL" or "OUTER" or "CROSS" or "ON" or "AND" or "OR" or "AS" or "WITH" or "NOT" or "IN" or "IS" or "NULL" or "GROUP" or "ORDER" or "HAVING" or "UNION";
 
     static readonly HashSet<string> Starters = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","INSERT","UPDATE","DELETE","DECLARE","SET","IF","ELSE","WHILE","BEGIN","END","RETURN","EXEC","EXECUTE","CREATE","DROP","ALTER","PRINT",
