@@ -43,12 +43,12 @@ CREATE TABLE Z_ReportDataType (
     Description nvarchar(50) NOT NULL
 )
 GO
--- One row per operator and data type; operatorSql is the SQL comparison, valueCount the values it takes.
+-- One row per operator and data type; operatorSign is the SQL comparison, valueCount the values it takes.
 CREATE TABLE Z_ReportOperator (
     operatorID smallint NOT NULL,
     typeID smallint NOT NULL,
     operatorDesc nvarchar(50) NOT NULL,
-    operatorSql nvarchar(20) NOT NULL,
+    operatorSign nvarchar(20) NOT NULL,
     valueCount smallint NOT NULL DEFAULT 1,
     PRIMARY KEY (operatorID, typeID)
 )
@@ -256,29 +256,29 @@ INSERT INTO Z_ReportDataType (typeId, Description) VALUES (3, N'بلی/خیر')
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (4, N'تاریخ')
 INSERT INTO Z_ReportDataType (typeId, Description) VALUES (5, N'تاریخ متنی')
 GO
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 1, N'مساوی', '=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (2, 1, N'مخالف', '<>', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (3, 1, N'بزرگتر از', '>', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (4, 1, N'کوچکتر از', '<', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (5, 1, N'بزرگتر یا مساوی', '>=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (6, 1, N'کوچکتر یا مساوی', '<=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (7, 1, N'بین', 'BETWEEN', 2)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 2, N'مساوی', '=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (2, 2, N'مخالف', '<>', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (8, 2, N'شامل', 'LIKE', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 3, N'مساوی', '=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 4, N'مساوی', '=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (3, 4, N'بعد از', '>', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (4, 4, N'قبل از', '<', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (5, 4, N'از تاریخ', '>=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (6, 4, N'تا تاریخ', '<=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (7, 4, N'بین', 'BETWEEN', 2)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (1, 5, N'مساوی', '=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (3, 5, N'بعد از', '>', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (4, 5, N'قبل از', '<', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (5, 5, N'از تاریخ', '>=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (6, 5, N'تا تاریخ', '<=', 1)
-INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSql, valueCount) VALUES (7, 5, N'بین', 'BETWEEN', 2)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (1, 1, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (2, 1, N'مخالف', '<>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (3, 1, N'بزرگتر از', '>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (4, 1, N'کوچکتر از', '<', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (5, 1, N'بزرگتر یا مساوی', '>=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (6, 1, N'کوچکتر یا مساوی', '<=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (7, 1, N'بین', 'BETWEEN', 2)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (1, 2, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (2, 2, N'مخالف', '<>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (8, 2, N'شامل', 'LIKE', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (1, 3, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (1, 4, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (3, 4, N'بعد از', '>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (4, 4, N'قبل از', '<', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (5, 4, N'از تاریخ', '>=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (6, 4, N'تا تاریخ', '<=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (7, 4, N'بین', 'BETWEEN', 2)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (1, 5, N'مساوی', '=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (3, 5, N'بعد از', '>', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (4, 5, N'قبل از', '<', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (5, 5, N'از تاریخ', '>=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (6, 5, N'تا تاریخ', '<=', 1)
+INSERT INTO Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount) VALUES (7, 5, N'بین', 'BETWEEN', 2)
 GO
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (1, N'جستجوي كل', 'SELECT TotalAccCode AS SCode, TotalAccDesc AS SName FROM A_TotalAccIdent')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (2, N'جستجوي معين', 'SELECT AstAccCode AS SCode, AstAccDesc AS SName FROM A_AstAccIdent')
