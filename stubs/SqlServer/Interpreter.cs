@@ -31,7 +31,7 @@ enum Flow { Normal, Break, Continue, Return }
 
 class Engine
 {
-    public string DbName, User;
+    public string DbName, User; readonly string loginDb;
     SqliteConnection cn;
     readonly Translator tr;
     Frame frame = new();
@@ -46,7 +46,7 @@ class Engine
 
     public Engine(string db, string user)
     {
-        User = user; tr = new Translator(this);
+        User = user; tr = new Translator(this); loginDb = db;
         Open(db);
     }
 
@@ -72,9 +72,11 @@ class Engine
 
     public void Close() { try { cn?.Dispose(); } catch { } }
 
+    bool inSchema;
     void RunSchema()
     {
         if (!Directory.Exists(Program.SchemaDir)) return;
+        inSchema = true;
         foreach (var f in Directory.GetFiles(Program.SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x), StringComparer.Ordinal))
         {
             var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
@@ -86,11 +88,14 @@ class Engine
                 catch (Exception e) { Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
             }
         }
+        inSchema = false;
     }
 
     void Exec(string sql)
     {
-        using var c = cn.CreateCommand(); c.CommandText = sql; c.ExecuteNonQuery();
+        Program.Trace("  sqlite: " + sql);
+        using var c = cn.CreateCommand(); c.CommandText = sql;
+        try { c.ExecuteNonQuery(); } catch (SqliteException e) { throw Map(e, sql); }
     }
     object Scalar(string sql, params (string, object)[] ps)
     {
@@ -103,7 +108,7 @@ class Engine
     void SysViews()
     {
         const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
-        const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, lower(p.type) AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
+        const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, replace(lower(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, 1, instr(p.type, '(') - 1) ELSE p.type END), 'integer', 'int') AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
         Exec($"CREATE TEMP VIEW IF NOT EXISTS sysobjects AS {objs}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_objects\" AS SELECT * FROM sysobjects");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_tables\" AS SELECT * FROM sysobjects WHERE xtype = 'U'");
@@ -414,7 +419,7 @@ class Engine
             case "commit": if (tranCount > 0) { Commit(); if (tranCount == 0) o.TranEvent(9); } return Flow.Normal;
             case "rollback": if (tranCount > 0) { Rollback(); o.TranEvent(10); } return Flow.Normal;
             case "save": return Flow.Normal;
-            case "use": Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
+            case "use": if (inSchema) return Flow.Normal; Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
             case "grant": case "deny": case "revoke": case "goto": case "waitfor": return Flow.Normal;
@@ -474,7 +479,7 @@ class Engine
         if (i < b && t[i].IsOp("(")) { int d = 0; do { if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--; i++; } while (d > 0 && i < b); }
         return i;
     }
-    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.V));
+    static string TypeStr(List<Tok> t, int a, int b) => string.Concat(t.Skip(a).Take(b - a).Select(x => x.Is("max") ? "-1" : x.V));
 
     void Declare(List<Tok> t, int a, int b)
     {
@@ -891,6 +896,8 @@ class Engine
                     Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
                 }
             }
+            else if (t[k].Is("ADD") && TopLevel(t, k, b, "DEFAULT") is int df && df > 0 && TopLevel(t, df, b, "FOR") is int fo && fo > 0)
+                SetDefault(t[a + 2].Last, t[fo + 1].Last, tr.Expr(t, df + 1, fo, new Translated()));
             else if (t[k].Is("DROP") && t[k + 1].Is("COLUMN")) foreach (var (x, _) in SplitCommas(t, k + 2, b)) Exec($"ALTER TABLE {nm} DROP COLUMN {Translator.Quote(t[x].Last)}");
             return;
         }
@@ -914,6 +921,13 @@ class Engine
                 if (!noCount) o.Done(rowCount, true);
                 return;
             }
+        }
+        if ((first.Is("UPDATE") || first.Is("DELETE")) && JoinedDml(t, a, b) is { } jd)
+        {
+            var rj = Run(jd.sql, jd.q, false);
+            rowCount = Math.Max(0, rj.Affected);
+            if (!noCount) o.Done(rowCount, true);
+            return;
         }
         var q = tr.Query(t, a, b);
         string sql = q.Sql;
@@ -948,6 +962,92 @@ class Engine
             rowCount = Math.Max(0, r.Affected);
             if (!noCount && (first.Is("INSERT") || first.Is("UPDATE") || first.Is("DELETE") || first.Is("MERGE"))) o.Done(rowCount, true);
         }
+    }
+
+    static int TopLevel(List<Tok> t, int from, int to, string kw)
+    {
+        int d = 0, cd = 0;
+        for (int i = from; i < to; i++)
+        {
+            if (t[i].IsOp("(")) d++; else if (t[i].IsOp(")")) d--;
+            else if (t[i].Is("CASE")) cd++; else if (t[i].Is("END")) cd--;
+            else if (d == 0 && cd == 0 && t[i].Is(kw)) return i;
+        }
+        return -1;
+    }
+
+    // UPDATE x SET .. FROM .. JOIN .. and DELETE x FROM .. JOIN ..: the target's rows are found by rowid through the joined query.
+    (string sql, Translated q)? JoinedDml(List<Tok> t, int a, int b)
+    {
+        bool upd = t[a].Is("UPDATE");
+        int i = a + 1;
+        if (!upd && t[i].Is("FROM")) i++;
+        var x = t[i];
+        int set = upd ? i + 1 : -1;
+        if (upd && (set >= b || !t[set].Is("SET"))) return null;
+        int from = upd ? TopLevel(t, set + 1, b, "FROM") : i + 1;
+        if (from < 0 || from >= b || !t[from].Is("FROM")) return null;
+        int where = TopLevel(t, from + 1, b, "WHERE"); if (where < 0) where = b;
+        string xn = x.Last, real = null;
+        var q = new Translated();
+        for (int k = from + 1, d = 0; k < where; k++)
+        {
+            if (t[k].IsOp("(")) d++; else if (t[k].IsOp(")")) d--;
+            if (d != 0 || !(t[k].K is K.Name or K.QId or K.Word) || (t[k].K == K.Word && Parser.IsKeyword(t[k].V))) continue;
+            int n = k + 1; if (n < where && t[n].Is("AS")) n++;
+            bool aliased = n < where && (t[n].K == K.QId || (t[n].K == K.Word && !Parser.IsKeyword(t[n].V)));
+            if ((aliased && t[n].V.Equals(xn, StringComparison.OrdinalIgnoreCase)) || (!aliased && t[k].Last.Equals(xn, StringComparison.OrdinalIgnoreCase))) { real = tr.Expr(t, k, k + 1, q); break; }
+        }
+        string xq = Translator.Quote(xn);
+        string fromSql = tr.Expr(t, from + 1, where, q);
+        if (real == null) { real = tr.Expr(t, i, i + 1, q); fromSql = real + " AS " + xq + ", " + fromSql; }
+        string whereSql = where < b ? " WHERE " + tr.Expr(t, where + 1, b, q) : "";
+        if (!upd) return ($"DELETE FROM {real} WHERE rowid IN (SELECT {xq}.rowid FROM {fromSql}{whereSql})", q);
+        var cols = new List<string>(); var vals = new List<string>();
+        foreach (var (p, e) in SplitCommas(t, set + 1, from))
+        {
+            string col = Translator.Quote(t[p].Last), op = t[p + 1].V, v = tr.Expr(t, p + 2, e, q);
+            if (op == "+=") v = $"tsql_add({xq}.{col}, ({v}))"; else if (op == "-=") v = $"{xq}.{col} - ({v})";
+            cols.Add(col); vals.Add(v);
+        }
+        return ($"UPDATE {real} AS {xq} SET {string.Join(", ", cols.Select((c, k) => $"{c} = __u.v{k}"))} FROM (SELECT {xq}.rowid AS __rid, {string.Join(", ", vals.Select((v, k) => $"{v} AS v{k}"))} FROM {fromSql}{whereSql}) AS __u WHERE {xq}.rowid = __u.__rid", q);
+    }
+
+    // ALTER TABLE .. ADD DEFAULT .. FOR col: SQLite keeps defaults only in the CREATE text, so the text is amended in place.
+    void SetDefault(string table, string col, string expr)
+    {
+        var sql = Scalar("SELECT sql FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", ("@n", table)) as string;
+        if (sql == null) throw new SqlError(4902, $"Cannot find the object \"{table}\" because it does not exist or you do not have permissions.");
+        int at = sql.IndexOf(Translator.Quote(col) + " ", StringComparison.OrdinalIgnoreCase);
+        if (at < 0) return;
+        int d = 0, i = at; bool q = false;
+        for (; i < sql.Length; i++)
+        {
+            char c = sql[i];
+            if (c == '\'') q = !q;
+            else if (q) continue;
+            else if (c == '(') d++;
+            else if (c == ')') { if (d == 0) break; d--; }
+            else if (c == ',' && d == 0) break;
+        }
+        var def = sql[at..i];
+        int old = def.IndexOf(" DEFAULT (", StringComparison.Ordinal);
+        if (old >= 0) return;
+        sql = sql[..i] + $" DEFAULT ({expr})" + sql[i..];
+        long ver = (long)Scalar("PRAGMA schema_version");
+        Exec("PRAGMA writable_schema = ON");
+        try { Scalar("UPDATE sqlite_master SET sql = @s WHERE type = 'table' AND name = @n COLLATE NOCASE", ("@s", sql), ("@n", table)); Exec($"PRAGMA schema_version = {ver + 1}"); }
+        finally { Exec("PRAGMA writable_schema = OFF"); }
+    }
+
+    public void Reset()
+    {
+        if (tranCount > 0) { tranCount = 0; try { Exec("ROLLBACK"); } catch { } }
+        var temps = new List<string>();
+        using (var c = cn.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table'"; using var r = c.ExecuteReader(); while (r.Read()) temps.Add(r.GetString(0)); }
+        foreach (var n in temps) Exec($"DROP TABLE IF EXISTS temp.{Translator.Quote(n)}");
+        noCount = false;
+        if (!DbName.Equals(loginDb, StringComparison.OrdinalIgnoreCase)) Open(loginDb);
     }
 
     // ---- SQLite functions with T-SQL's meaning ----
@@ -1064,6 +1164,7 @@ class Parser
 {
     readonly List<Tok> t; public int P;
     public Parser(List<Tok> ts) { t = ts; }
+    public static bool IsKeyword(string w) => Starters.Contains(w) || w.ToUpperInvariant() is "FROM" or "WHERE" or "JOIN" or "INNER" or "LEFT" or "RIGHT" or "FULL" or "OUTER" or "CROSS" or "ON" or "AND" or "OR" or "AS" or "WITH" or "NOT" or "IN" or "IS" or "NULL" or "GROUP" or "ORDER" or "HAVING" or "UNION";
 
     static readonly HashSet<string> Starters = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","INSERT","UPDATE","DELETE","DECLARE","SET","IF","ELSE","WHILE","BEGIN","END","RETURN","EXEC","EXECUTE","CREATE","DROP","ALTER","PRINT",
