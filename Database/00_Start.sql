@@ -11,6 +11,8 @@ CREATE TABLE Z_OpSys (
     SysCode smallint NOT NULL,
     OpCode int NOT NULL,
     OpDesc nvarchar(200) NULL,
+    WriteFlag bit NOT NULL DEFAULT 1,
+    OtherFlag bit NOT NULL DEFAULT 0,
     PRIMARY KEY (SysCode, OpCode)
 )
 GO
@@ -56,6 +58,17 @@ CREATE TABLE Z_UserAccess (
     IsReadAll bit NOT NULL DEFAULT 0,
     IsWriteAll bit NOT NULL DEFAULT 0,
     PRIMARY KEY (OpCode, SysCode, UserTypeCode)
+)
+GO
+-- Every operation of a system with the rights a user type has on it (UserTypeCode is NULL where none are stored yet).
+CREATE FUNCTION dbo.Z_UserAcessTable (@SysCode smallint, @UserTypeCode smallint)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT O.OpCode, O.OpDesc, O.SysCode, A.UserTypeCode, A.IsRead, A.IsWrite, A.IsMod, A.IsDel, A.IsReadAll, A.IsWriteAll, O.WriteFlag, O.OtherFlag
+    FROM Z_OpSys O
+    LEFT JOIN Z_UserAccess A ON A.OpCode = O.OpCode AND A.SysCode = O.SysCode AND A.UserTypeCode = @UserTypeCode
+    WHERE O.SysCode = @SysCode
 )
 GO
 -- Password is reversed to its readable form by the caller with dbo.EncodeDecode(Password, 1).
