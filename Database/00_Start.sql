@@ -40,6 +40,10 @@ CREATE TABLE Z_UserType (
     PRIMARY KEY (SysCode, UserTypeCode)
 )
 GO
+CREATE VIEW Z_vwUserType
+AS
+SELECT UserTypeCode, UserTypeDesc, SysCode FROM Z_UserType
+GO
 CREATE TABLE Z_Usersys (
     SysCode smallint NOT NULL,
     UserTypeCode smallint NOT NULL,
@@ -206,6 +210,14 @@ CREATE VIEW I_LimitInvUserType
 AS
 SELECT A.SysCode, A.UserTypeCode, A.AllowFlag, I.InvCode, I.InvName, I.Address, I.InvType, I.DetailCode, I.InvClass
 FROM I_UserTypeInvAllow A
+INNER JOIN Inventory I ON I.InvCode = A.InvCode
+GO
+-- The warehouses each user type may use, by name (AllowFlag is updated through it).
+CREATE VIEW I_UserTypeInvAllowV
+AS
+SELECT A.UserTypeCode, T.UserTypeDesc, A.AllowFlag, A.InvCode, I.InvName, A.SysCode
+FROM I_UserTypeInvAllow A
+INNER JOIN Z_UserType T ON T.SysCode = A.SysCode AND T.UserTypeCode = A.UserTypeCode
 INNER JOIN Inventory I ON I.InvCode = A.InvCode
 GO
 CREATE TABLE Good (
