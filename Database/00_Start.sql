@@ -11,6 +11,8 @@ CREATE TABLE Z_OpSys (
     SysCode smallint NOT NULL,
     OpCode int NOT NULL,
     OpDesc nvarchar(200) NULL,
+    WriteFlag bit NOT NULL DEFAULT 1,
+    OtherFlag bit NOT NULL DEFAULT 0,
     PRIMARY KEY (SysCode, OpCode)
 )
 GO
@@ -38,6 +40,10 @@ CREATE TABLE Z_UserType (
     PRIMARY KEY (SysCode, UserTypeCode)
 )
 GO
+CREATE VIEW Z_vwUserType
+AS
+SELECT UserTypeCode, UserTypeDesc, SysCode FROM Z_UserType
+GO
 CREATE TABLE Z_Usersys (
     SysCode smallint NOT NULL,
     UserTypeCode smallint NOT NULL,
@@ -56,6 +62,17 @@ CREATE TABLE Z_UserAccess (
     IsReadAll bit NOT NULL DEFAULT 0,
     IsWriteAll bit NOT NULL DEFAULT 0,
     PRIMARY KEY (OpCode, SysCode, UserTypeCode)
+)
+GO
+-- Every operation of a system with the rights a user type has on it (UserTypeCode is NULL where none are stored yet).
+CREATE FUNCTION dbo.Z_UserAcessTable (@SysCode smallint, @UserTypeCode smallint)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT O.OpCode, O.OpDesc, O.SysCode, A.UserTypeCode, A.IsRead, A.IsWrite, A.IsMod, A.IsDel, A.IsReadAll, A.IsWriteAll, O.WriteFlag, O.OtherFlag
+    FROM Z_OpSys O
+    LEFT JOIN Z_UserAccess A ON A.OpCode = O.OpCode AND A.SysCode = O.SysCode AND A.UserTypeCode = @UserTypeCode
+    WHERE O.SysCode = @SysCode
 )
 GO
 -- Password is reversed to its readable form by the caller with dbo.EncodeDecode(Password, 1).
@@ -87,6 +104,18 @@ BEGIN
     END
     RETURN @Result
 END
+GO
+-- A user's saved window position per screen (OpCode is the screen's menu code in its Tag).
+CREATE TABLE Z_LoadFormByProfile (
+    OpCode int NOT NULL,
+    SysCode smallint NOT NULL,
+    UserCode int NOT NULL,
+    xleft int NOT NULL,
+    xtop int NOT NULL,
+    xwidth int NOT NULL,
+    xheight int NOT NULL,
+    PRIMARY KEY (OpCode, SysCode, UserCode)
+)
 GO
 CREATE TABLE Z_Config (
     CompanyName nvarchar(200) NULL,
@@ -123,8 +152,8 @@ CREATE TABLE Z_Config (
     MyDocChap nvarchar(100) NULL,
     LcnBarcodeSize nvarchar(20) NULL,
     LcnBarcodeClientSize nvarchar(20) NULL,
-    Arm1 varbinary(max) NULL,
-    Arm2 varbinary(max) NULL
+    Arm1 image NULL,
+    Arm2 image NULL
 )
 GO
 CREATE TABLE A_FinancYearInf (
@@ -183,6 +212,14 @@ SELECT A.SysCode, A.UserTypeCode, A.AllowFlag, I.InvCode, I.InvName, I.Address, 
 FROM I_UserTypeInvAllow A
 INNER JOIN Inventory I ON I.InvCode = A.InvCode
 GO
+-- The warehouses each user type may use, by name (AllowFlag is updated through it).
+CREATE VIEW I_UserTypeInvAllowV
+AS
+SELECT A.UserTypeCode, T.UserTypeDesc, A.AllowFlag, A.InvCode, I.InvName, A.SysCode
+FROM I_UserTypeInvAllow A
+INNER JOIN Z_UserType T ON T.SysCode = A.SysCode AND T.UserTypeCode = A.UserTypeCode
+INNER JOIN Inventory I ON I.InvCode = A.InvCode
+GO
 CREATE TABLE Good (
     GoodCode nvarchar(30) NOT NULL PRIMARY KEY,
     GoodName nvarchar(200) NOT NULL,
@@ -237,8 +274,8 @@ CREATE TABLE Z_Dashboards (
     DashboardName nvarchar(200) NULL,
     SysCode smallint NULL,
     OrderNo int NULL,
-    Query nvarchar(max) NULL,
-    Dashboard nvarchar(max) NULL
+    Query ntext NULL,
+    Dashboard ntext NULL
 )
 GO
 -- @QueryOnly = 1 replaces only the stored query of a dashboard; otherwise the row is written whole.
