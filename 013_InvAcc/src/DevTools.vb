@@ -273,7 +273,7 @@ Err_:
     End Sub
 
     Public Sub QueryErrors(Optional ByRef NoWait As Boolean = False)
-        Dim ToForm As New Errdlg
+        Dim ToForm As Errdlg = Errdlg
         If NoWait Then
             PopAllErrors(UpTo:=10000)
         Else
@@ -1371,7 +1371,7 @@ Err_:
                 Return "Mali"
 
             Case 40
-                Return "Management"
+                Return "Managment"
 
             Case 12
                 Return "Personel"
