@@ -166,32 +166,88 @@ class TdsSession
 
     public TdsSession(TcpClient c) { s = c.GetStream(); }
 
-    bool reset;
-    (int type, byte[] data)? ReadMessage()
+    // MARS: after login the client may wrap TDS packets in SMP frames (16-byte header), one logical session per SID.
+    class Smp { public uint Seq, ClientWnd, MyWnd = 4; public List<byte> In = new(); public Queue<byte[]> Out = new(); public MemoryStream Msg; public int Type; public bool Reset; }
+    readonly Dictionary<int, Smp> smp = new();
+    bool mars;
+    readonly Smp plain = new();
+
+    (int sid, int type, byte[] data, bool reset)? ReadMessage()
     {
-        var ms = new MemoryStream(); int type = 0; bool firstPacket = true;
-        var h = new byte[8];
         while (true)
         {
-            if (!ReadFull(h, 8)) return null;
-            type = h[0]; int len = (h[2] << 8) | h[3];
-            if (firstPacket) { reset = (h[1] & 0x08) != 0; firstPacket = false; }
-            var body = new byte[len - 8];
-            if (!ReadFull(body, body.Length)) return null;
-            ms.Write(body);
-            if ((h[1] & 1) != 0) break;
+            var (sid, pkt) = ReadPacket();
+            if (pkt == null) return null;
+            var st = mars ? smp[sid] : plain;
+            if (st.Msg == null) { st.Msg = new MemoryStream(); st.Type = pkt[0]; st.Reset = (pkt[1] & 0x08) != 0; }
+            st.Msg.Write(pkt, 8, pkt.Length - 8);
+            if ((pkt[1] & 1) != 0) { var d = st.Msg.ToArray(); st.Msg = null; return (sid, st.Type, d, st.Reset); }
         }
-        return (type, ms.ToArray());
     }
-    bool ReadFull(byte[] b, int n)
+
+    (int sid, byte[] pkt) ReadPacket()
     {
-        int o = 0;
+        while (true)
+        {
+            if (mars)
+                foreach (var kv in smp)
+                {
+                    var i = kv.Value.In;
+                    if (i.Count >= 8 && i.Count >= ((i[2] << 8) | i[3])) { int n = (i[2] << 8) | i[3]; var p = i.GetRange(0, n).ToArray(); i.RemoveRange(0, n); return (kv.Key, p); }
+                }
+            var first = new byte[1];
+            if (!ReadFull(first, 1)) return (0, null);
+            if (first[0] == 0x53) { mars = true; if (!ReadSmp()) return (0, null); continue; }
+            var h = new byte[8]; h[0] = first[0];
+            if (!ReadFull(h, 7, 1)) return (0, null);
+            int len = (h[2] << 8) | h[3];
+            var pkt = new byte[len]; Array.Copy(h, pkt, 8);
+            if (!ReadFull(pkt, len - 8, 8)) return (0, null);
+            return (0, pkt);
+        }
+    }
+
+    bool ReadSmp()
+    {
+        var h = new byte[16]; h[0] = 0x53;
+        if (!ReadFull(h, 15, 1)) return false;
+        int flags = h[1], sid = BitConverter.ToUInt16(h, 2);
+        uint len = BitConverter.ToUInt32(h, 4), seq = BitConverter.ToUInt32(h, 8), wnd = BitConverter.ToUInt32(h, 12);
+        var body = new byte[len - 16];
+        if (!ReadFull(body, body.Length)) return false;
+        Program.Trace($"smp in flags={flags} sid={sid} len={len} seq={seq} wnd={wnd}");
+        if ((flags & 1) != 0) smp[sid] = new Smp();
+        if (!smp.TryGetValue(sid, out var st)) return true;
+        st.ClientWnd = wnd;
+        if ((flags & 8) != 0)
+        {
+            st.In.AddRange(body);
+            if (seq + 2 > st.MyWnd) { st.MyWnd = seq + 8; SmpFrame(2, sid, st, Array.Empty<byte>()); }
+        }
+        if ((flags & 4) != 0) { smp.Remove(sid); return true; }
+        return true;
+    }
+
+    void SmpFrame(int flags, int sid, Smp st, byte[] data)
+    {
+        Program.Trace($"smp out flags={flags} sid={sid} len={data.Length + 16} seq={st.Seq} wnd={st.MyWnd}");
+        var f = new byte[16 + data.Length];
+        f[0] = 0x53; f[1] = (byte)flags; BitConverter.GetBytes((ushort)sid).CopyTo(f, 2); BitConverter.GetBytes((uint)f.Length).CopyTo(f, 4);
+        BitConverter.GetBytes(st.Seq).CopyTo(f, 8); BitConverter.GetBytes(st.MyWnd).CopyTo(f, 12);
+        data.CopyTo(f, 16); s.Write(f);
+    }
+
+    bool ReadFull(byte[] b, int n, int o = 0)
+    {
+        n += o;
         while (o < n) { int r = s.Read(b, o, n - o); if (r <= 0) return false; o += r; }
         return true;
     }
-    void Send(int type, byte[] data)
+
+    void Send(int sid, int type, byte[] data)
     {
-        int max = packetSize - 8, off = 0; byte id = 1;
+        var st = mars && smp.TryGetValue(sid, out var x) ? x : null;
+        int max = packetSize - 8 - (st != null ? 16 : 0), off = 0; byte id = 1;
         do
         {
             int n = Math.Min(max, data.Length - off);
@@ -199,8 +255,11 @@ class TdsSession
             p[0] = (byte)type; p[1] = (byte)(off + n >= data.Length ? 1 : 0);
             p[2] = (byte)((n + 8) >> 8); p[3] = (byte)(n + 8); p[6] = id++;
             Array.Copy(data, off, p, 8, n);
-            s.Write(p); off += n;
+            if (st == null) s.Write(p); else st.Out.Enqueue(p);
+            off += n;
         } while (off < data.Length);
+        // Mono's client cannot send SMP ACKs (its control packets fail), so its window is not waited for.
+        while (st != null && st.Out.Count > 0) { st.Seq++; SmpFrame(8, sid, st, st.Out.Dequeue()); }
     }
 
     public void Run()
@@ -211,20 +270,20 @@ class TdsSession
             {
                 var m = ReadMessage();
                 if (m == null) break;
-                var (type, data) = m.Value;
+                var (sid, type, data, reset) = m.Value;
                 var w = new TdsWriter();
                 if (reset && Eng != null) Eng.Reset();
                 switch (type)
                 {
-                    case 0x12: PreLogin(w); break;
-                    case 0x10: if (!Login(data, w)) { Send(4, w.Ms.ToArray()); return; } break;
+                    case 0x12: PreLogin(data, w); break;
+                    case 0x10: if (!Login(data, w)) { Send(sid, 4, w.Ms.ToArray()); return; } break;
                     case 0x01: Batch(data, w); break;
                     case 0x03: Rpc(data, w); break;
                     case 0x0E: TranMgr(data, w); break;
                     case 0x06: w.Done(0xFD, 0x20, 0); break;
                     default: w.Message(true, 50000, 1, 16, "Unsupported TDS message " + type, "", 1); w.Done(0xFD, 2, 0); break;
                 }
-                Send(4, w.Ms.ToArray());
+                Send(sid, 4, w.Ms.ToArray());
             }
         }
         catch (IOException) { }
@@ -232,10 +291,12 @@ class TdsSession
         finally { Eng?.Close(); s.Close(); }
     }
 
-    void PreLogin(TdsWriter w)
+    void PreLogin(byte[] d, TdsWriter w)
     {
-        // VERSION, ENCRYPTION (not supported), INSTOPT, THREADID, MARS (off)
-        var opts = new (int tok, byte[] val)[] { (0, new byte[] { 16, 0, 0x10, 0x00, 0, 0 }), (1, new byte[] { 2 }), (2, new byte[] { 0 }), (3, new byte[4]), (4, new byte[] { 0 }) };
+        int marsReq = 0;
+        for (int i = 0; i + 4 < d.Length && d[i] != 0xFF; i += 5) if (d[i] == 4) marsReq = d[(d[i + 1] << 8) | d[i + 2]];
+        // VERSION, ENCRYPTION (not supported), INSTOPT, THREADID, MARS (as asked)
+        var opts = new (int tok, byte[] val)[] { (0, new byte[] { 16, 0, 0x10, 0x00, 0, 0 }), (1, new byte[] { 2 }), (2, new byte[] { 0 }), (3, new byte[4]), (4, new byte[] { (byte)marsReq }) };
         int off = opts.Length * 5 + 1;
         foreach (var o in opts) { w.U8(o.tok); w.U8(off >> 8); w.U8(off & 0xFF); w.U8(0); w.U8(o.val.Length); off += o.val.Length; }
         w.U8(0xFF);
