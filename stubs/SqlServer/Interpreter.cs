@@ -955,6 +955,7 @@ class Engine
         if (r.Names.Count > 0)
         {
             rowCount = r.Rows.Count;
+            if (!q.Star) foreach (var (i, ty) in q.Hints) if (i < r.Decls.Count && r.Decls[i] == null) r.Decls[i] = ty;
             o.Result(Conv.Columns(r.Names, r.Decls, r.Rows), r.Rows, !noCount);
         }
         else

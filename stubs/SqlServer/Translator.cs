@@ -122,6 +122,8 @@ class Translated
     public List<string> Assign = new();
     public string Into;
     public HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
+    public Dictionary<int, string> Hints = new();
+    public bool Star;
 }
 
 class Translator
@@ -190,10 +192,21 @@ class Translator
         string limit = null, alias = null;
         bool inList = false;
         bool itemStart = false;
+        int item = 0, itemOps = 0, itemStartPiece = 0; string itemCast = null; bool listDone = false;
+        void EndItem()
+        {
+            if (top && !listDone && itemOps == 1 && itemCast != null) cur.Hints[item] = itemCast;
+            var ps = pieces.Skip(itemStartPiece).Where(p => p.s != ",").ToList();
+            bool named = ps.Any(p => p.s.Equals("AS", StringComparison.OrdinalIgnoreCase) || p.s.StartsWith("AS \"")) || (ps.Count >= 2 && ps[^1].k == 0 && ps[^2].k == 0);
+            bool col = ps.Count == 1 && (ps[0].s.EndsWith("*") || ps[0].k == 0) && (char.IsLetter(ps[0].s[0]) || ps[0].s[0] is '"' or '_' || ps[0].s.EndsWith("*")) && !ps[0].s.Contains('(');
+            if (top && !listDone && !named && !col && ps.Count > 0) { pieces.Add(("AS \"\"", 3)); }
+            item++; itemOps = 0; itemCast = null; itemStartPiece = pieces.Count;
+        }
         for (int i = 0; i < ns.Count; i++)
         {
             var n = ns[i];
             Node next = i + 1 < ns.Count ? ns[i + 1] : null;
+            if (inList && n.Kids != null) itemOps++;
             if (n.Case) { pieces.Add(("CASE " + Emit(n.Kids, false) + " END", 0)); itemStart = false; continue; }
             if (n.Group)
             {
@@ -217,12 +230,12 @@ class Translator
                     itemStart = inList; continue;
                 }
                 if (t.Is("WITH") && next != null && IsHintGroup(next)) { i++; continue; }
-                if (t.Is("SELECT")) { inList = true; itemStart = true; pieces.Add(("SELECT", 3)); continue; }
-                if (t.Is("DISTINCT") || t.Is("ALL")) { pieces.Add((t.V, 3)); itemStart = inList; continue; }
+                if (t.Is("SELECT")) { inList = true; itemStart = true; pieces.Add(("SELECT", 3)); itemStartPiece = pieces.Count; continue; }
+                if (t.Is("DISTINCT") || t.Is("ALL")) { pieces.Add((t.V, 3)); itemStart = inList; if (inList) itemStartPiece = pieces.Count; continue; }
                 if (inList && (t.Is("FROM") || t.Is("INTO") || t.Is("WHERE") || t.Is("UNION") || t.Is("GROUP") || t.Is("ORDER") || t.Is("EXCEPT") || t.Is("INTERSECT")))
                 {
                     if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
-                    inList = false;
+                    EndItem(); inList = false; listDone = true;
                     if (t.Is("INTO") && top && next != null) { cur.Into = NameText(next.T); i++; continue; }
                 }
                 if (t.Is("CURRENT_TIMESTAMP")) { pieces.Add(("tsql_getdate()", 0)); continue; }
@@ -230,13 +243,17 @@ class Translator
             if (t.IsOp(",") && inList)
             {
                 if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
-                itemStart = true; pieces.Add((",", 3)); continue;
+                itemStart = true; EndItem(); pieces.Add((",", 3)); itemStartPiece = pieces.Count; continue;
             }
             if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT")))
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
-                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++; continue;
+                lastCast = null;
+                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++;
+                if (inList) { itemOps++; itemCast = lastCast; }
+                continue;
             }
+            if (inList && t.K == K.Op) itemOps++;
             switch (t.K)
             {
                 case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
@@ -251,6 +268,8 @@ class Translator
             }
         }
         if (alias != null) pieces.Add(("AS " + Quote(alias), 3));
+        if (inList) EndItem();
+        if (top && pieces.Any(p => p.s == "*" || p.s.EndsWith(".*"))) cur.Star = true;
         var s = Join(pieces);
         if (limit != null) s += " LIMIT " + limit;
         return s;
@@ -328,6 +347,7 @@ class Translator
 
     public static string TypeText(List<Node> ns) => string.Concat(ns.Select(n => n.Group ? "(" + string.Join(",", Args(n.Kids).Select(a => TypeText(a))) + ")" : n.T.V));
 
+    string lastCast;
     string Call(Tok name, List<Node> kids)
     {
         string fn = name.Last;
@@ -344,10 +364,12 @@ class Translator
                 {
                     int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
                     if (at < 0) break;
+                    lastCast = TypeText(kids.Skip(at + 1).ToList());
                     return $"tsql_convert('{TypeText(kids.Skip(at + 1).ToList())}', {Emit(kids.Take(at).ToList(), false)})";
                 }
             case "convert":
                 if (args.Count < 2) break;
+                lastCast = TypeText(args[0]);
                 return $"tsql_convert('{TypeText(args[0])}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
             case "dateadd": case "datediff": case "datepart": case "datename":
                 if (args.Count < 2) break;
