@@ -247,7 +247,7 @@ class Engine
         if (m.Contains("no such column:")) return new SqlError(207, $"Invalid column name '{Tail("no such column:")}'.");
         if (m.Contains("no such function:")) return new SqlError(195, $"'{Tail("no such function:")}' is not a recognized built-in function name.");
         if (m.Contains("already exists")) return new SqlError(2714, $"There is already an object named '{m.Split(' ').Skip(1).FirstOrDefault()?.Trim('"')}' in the database.");
-        if (m.Contains("syntax error")) return new SqlError(102, $"Incorrect syntax: {m}");
+        if (m.Contains("syntax error") || m.Contains("incomplete input") || m.Contains("unrecognized token")) return new SqlError(102, $"Incorrect syntax: {m}");
         return e.InnerException is SqlError se ? se : new SqlError(50000, m);
     }
 
@@ -375,7 +375,11 @@ class Engine
         foreach (var s in ss)
         {
             Flow fl;
-            try { fl = RunStmt(s, o); }
+            try
+            {
+                try { fl = RunStmt(s, o); }
+                catch (ArgumentOutOfRangeException) { throw new SqlError(102, $"Incorrect syntax near '{s.T[Math.Min(s.B, s.T.Count) - 1]}'."); }
+            }
             catch (SqlError e) when (tryDepth == 0 && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
             {
                 lastError = e; o.Error(e); fl = Flow.Normal;
@@ -423,7 +427,7 @@ class Engine
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
             case "grant": case "deny": case "revoke": case "goto": case "waitfor": return Flow.Normal;
-            case "backup": Backup(s); return Flow.Normal;
+            case "backup": case "restore": Backup(s); return Flow.Normal;
             case "end": case "else": throw new SqlError(156, $"Incorrect syntax near the keyword '{t[s.A].V}'.");
         }
         Sql(s, o);
@@ -566,14 +570,41 @@ class Engine
         else frame.Cursors.Remove(n);
     }
 
+    // BACKUP DATABASE x TO DISK = 'f' copies the database file; RESTORE DATABASE x FROM DISK = 'f' puts a copy back.
     void Backup(Stmt s)
     {
         var t = s.T;
+        string db = Translator.NameText(t[s.A + 2]);
         int i = s.A; while (i < s.B && t[i].K != K.Str) i++;
         if (i >= s.B) return;
         string path = t[i].V.Replace('\\', '/');
+        if (t[s.A].Is("RESTORE"))
+        {
+            if (db.Equals(DbName, StringComparison.OrdinalIgnoreCase)) throw new SqlError(3101, "Exclusive access could not be obtained because the database is in use.");
+            if (!File.Exists(path)) throw new SqlError(3201, $"Cannot open backup device '{path}'.");
+            File.Copy(path, FileOf(db), true); return;
+        }
         if (File.Exists(path)) File.Delete(path);
-        Scalar("VACUUM INTO @p", ("@p", path));
+        var schema = AttachDb(db) is string n ? Translator.Quote(n) + " " : "";
+        Scalar($"VACUUM {schema}INTO @p", ("@p", path));
+    }
+
+    // sp_detach_db sets a database file aside; sp_attach_db brings it back (or makes the database new).
+    void AttachDetach(bool attach, string db)
+    {
+        string f = FileOf(db), aside = f + ".detached";
+        if (!attach) { if (attached.Remove(db)) Exec($"DETACH DATABASE {Translator.Quote(db)}"); if (File.Exists(f)) File.Move(f, aside, true); return; }
+        if (File.Exists(f)) throw new SqlError(1801, $"Database '{db}' already exists. Choose a different database name.");
+        if (File.Exists(aside)) File.Move(aside, f); else new Engine(db, User).Close();
+    }
+
+    public void Databases()
+    {
+        Exec("CREATE TEMP TABLE IF NOT EXISTS \"sys_databases\" (name TEXT COLLATE TSQL, database_id int)");
+        Exec("DELETE FROM temp.\"sys_databases\"");
+        int id = 1;
+        foreach (var f in Directory.GetFiles(Program.DataDir, "*.db").OrderBy(x => x))
+            Scalar("INSERT INTO temp.\"sys_databases\" VALUES (@n, @i)", ("@n", Path.GetFileNameWithoutExtension(f)), ("@i", id++));
     }
 
     // ---- EXEC ----
@@ -611,7 +642,8 @@ class Engine
             foreach (var kv in outVars) if (f.Vars.TryGetValue(kv.Key, out var ov)) Assign(kv.Value, ov);
             return;
         }
-        if (name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase) || name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase) || name.StartsWith("sp_addextendedproperty", StringComparison.OrdinalIgnoreCase)) return;
+        if (name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase) || name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase)) { AttachDetach(name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase), Conv.ToStr(args[0].value)); return; }
+        if (name.StartsWith("sp_addextendedproperty", StringComparison.OrdinalIgnoreCase)) return;
         var outs = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
         int st = CallProc(name, args, outs, o);
         for (int i = 0; i < args.Count; i++)

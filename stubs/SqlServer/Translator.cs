@@ -326,6 +326,7 @@ class Translator
     {
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
+        if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
         if (parts.Count == 3)
         {
             var db = eng.AttachDb(parts[0]);
