@@ -25,6 +25,7 @@ class Routine
     public string Kind = "P", Name = "", RetType = "", TableVar;
     public List<(string name, string type, List<Tok> def, bool output)> Params = new();
     public List<Stmt> Body; public List<Tok> T; public int SelA, SelB, ColsA, ColsB;
+    public string Table; public HashSet<string> Events = new(StringComparer.OrdinalIgnoreCase); public bool Instead;
 }
 
 enum Flow { Normal, Break, Continue, Return }
@@ -64,7 +65,7 @@ class Engine
             cn.Open();
             Register();
             Exec("PRAGMA journal_mode=WAL");
-            Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT)");
+            Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
@@ -118,6 +119,9 @@ class Engine
         Exec("CREATE TEMP VIEW IF NOT EXISTS syscolumns AS SELECT * FROM \"sys_columns\"");
         Exec($"CREATE TEMP VIEW IF NOT EXISTS \"information_schema_columns\" AS {cols}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_tables\" AS SELECT 'db' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'V' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sysobjects WHERE xtype IN ('U','V')");
+        foreach (var v in new[] { "syslogins", "sysusers", "sys_syslogins", "sys_sysusers", "sys_server_principals", "sys_database_principals", "sys_sql_logins" })
+            Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
     }
 
@@ -430,8 +434,75 @@ class Engine
             case "backup": case "restore": Backup(s); return Flow.Normal;
             case "end": case "else": throw new SqlError(156, $"Incorrect syntax near the keyword '{t[s.A].V}'.");
         }
-        Sql(s, o);
+        if ((s.Kind is "enable" or "disable") || (s.Kind == "alter" && TopLevel(t, s.A, s.B, "TRIGGER") > 0 && (TopLevel(t, s.A, s.B, "ENABLE") > 0 || TopLevel(t, s.A, s.B, "DISABLE") > 0)))
+        {
+            int k = TopLevel(t, s.A, s.B, "TRIGGER");
+            bool off = TopLevel(t, s.A, s.B, "DISABLE") >= 0;
+            if (t[k + 1].Is("ALL")) Scalar("UPDATE main.__procs SET disabled = @d WHERE kind = 'TR'", ("@d", off ? 1 : 0));
+            else foreach (var (x, _) in SplitCommas(t, k + 1, s.B)) Scalar("UPDATE main.__procs SET disabled = @d WHERE name = @n", ("@d", off ? 1 : 0), ("@n", t[x].Last));
+            return Flow.Normal;
+        }
+        var trg = s.Kind is "insert" or "update" or "delete" ? Triggers(s) : null;
+        if (trg == null || trg.Count == 0) { Sql(s, o); return Flow.Normal; }
+        WithTriggers(s, o, trg);
         return Flow.Normal;
+    }
+
+    // ---- AFTER triggers: the statement's rows are caught by SQLite row triggers into inserted / deleted, then the T-SQL trigger bodies run ----
+    List<Routine> Triggers(Stmt s)
+    {
+        var t = s.T; int i = s.A + 1;
+        if (t[i].Is("INTO") || t[i].Is("FROM") || t[i].Is("TOP")) i++;
+        string x = t[i].Last;
+        string table = Scalar("SELECT name FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", ("@n", x)) as string;
+        if (table == null)
+        {
+            int from = TopLevel(t, i + 1, s.B, "FROM");
+            for (int k = from + 1; from > 0 && k + 1 < s.B; k++)
+                if ((t[k + 1].V.Equals(x, StringComparison.OrdinalIgnoreCase) || (t[k + 1].Is("AS") && t[k + 2].V.Equals(x, StringComparison.OrdinalIgnoreCase))) && t[k].K is K.Name or K.Word or K.QId) { table = t[k].Last; break; }
+        }
+        if (table == null) return null;
+        string ev = s.Kind.ToUpperInvariant();
+        var names = new List<string>();
+        using (var c = cn.CreateCommand())
+        {
+            c.CommandText = "SELECT name FROM main.__procs WHERE kind = 'TR' AND disabled = 0";
+            using var r = c.ExecuteReader(); while (r.Read()) names.Add(r.GetString(0));
+        }
+        var list = names.Select(GetRoutine).Where(r => r != null && !r.Instead && r.Table.Equals(table, StringComparison.OrdinalIgnoreCase) && r.Events.Contains(ev)).ToList();
+        if (list.Count > 0) trgTable = table;
+        return list;
+    }
+    string trgTable; HashSet<string> updatedCols;
+
+    void WithTriggers(Stmt s, Output o, List<Routine> trg)
+    {
+        string tq = Translator.Quote(trgTable);
+        var cols = new List<string>();
+        using (var c = cn.CreateCommand()) { c.CommandText = $"SELECT name FROM pragma_table_info(@t)"; c.Parameters.AddWithValue("@t", trgTable); using var r = c.ExecuteReader(); while (r.Read()) cols.Add(Translator.Quote(r.GetString(0))); }
+        string ev = s.Kind.ToUpperInvariant();
+        var keepUpd = updatedCols;
+        updatedCols = ev == "UPDATE" ? SplitCommas(s.T, TopLevel(s.T, s.A, s.B, "SET") + 1, TopLevel(s.T, s.A, s.B, "FROM") is int f && f > 0 ? f : TopLevel(s.T, s.A, s.B, "WHERE") is int w && w > 0 ? w : s.B).Select(p => s.T[p.a].Last).ToHashSet(StringComparer.OrdinalIgnoreCase) : null;
+        bool own = tranCount == 0;
+        if (own) Begin();
+        foreach (var n in new[] { "inserted", "deleted" }) { Exec($"DROP TABLE IF EXISTS temp.{n}"); Exec($"CREATE TEMP TABLE {n} AS SELECT * FROM {tq} WHERE 0"); }
+        string Row(string w) => string.Join(", ", cols.Select(c => w + "." + c));
+        if (ev != "DELETE") Exec($"CREATE TEMP TRIGGER __ti AFTER {ev} ON main.{tq} BEGIN INSERT INTO inserted VALUES ({Row("NEW")}); END");
+        if (ev != "INSERT") Exec($"CREATE TEMP TRIGGER __td AFTER {ev} ON main.{tq} BEGIN INSERT INTO deleted VALUES ({Row("OLD")}); END");
+        try { Sql(s, o); }
+        finally { Exec("DROP TRIGGER IF EXISTS temp.__ti"); Exec("DROP TRIGGER IF EXISTS temp.__td"); }
+        try
+        {
+            foreach (var r in trg)
+            {
+                var keep = frame; frame = new Frame { Proc = r.Name }; long rc = rowCount;
+                try { RunStmts(r.Body, o); } finally { frame = keep; rowCount = rc; }
+                if (tranCount == 0) throw new SqlError(3609, "The transaction ended in the trigger. The batch has been aborted.");
+            }
+        }
+        catch { if (own && tranCount > 0) Rollback(); throw; }
+        finally { updatedCols = keepUpd; foreach (var n in new[] { "inserted", "deleted" }) Exec($"DROP TABLE IF EXISTS temp.{n}"); }
+        if (own && tranCount > 0) Commit();
     }
 
     bool Cond(Stmt s)
@@ -643,7 +714,7 @@ class Engine
             return;
         }
         if (name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase) || name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase)) { AttachDetach(name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase), Conv.ToStr(args[0].value)); return; }
-        if (name.StartsWith("sp_addextendedproperty", StringComparison.OrdinalIgnoreCase)) return;
+        if (name.ToLowerInvariant() is "sp_addextendedproperty" or "sp_adduser" or "sp_dropuser" or "sp_addsrvrolemember" or "sp_addrolemember" or "sp_addlogin" or "sp_droplogin" or "sp_password" or "sp_grantdbaccess" or "sp_revokedbaccess" or "sp_change_users_login" or "sp_defaultdb" or "sp_droprolemember") return;
         var outs = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
         int st = CallProc(name, args, outs, o);
         for (int i = 0; i < args.Count; i++)
@@ -730,6 +801,14 @@ class Engine
         while (t[i].Is("CREATE") || t[i].Is("ALTER") || t[i].Is("OR")) i++;
         string what = t[i++].V.ToUpperInvariant();
         r.Name = t[i++].Last;
+        if (what == "TRIGGER")
+        {
+            r.Kind = "TR"; r.Table = t[i + 1].Last; i += 2;
+            if (t[i].Is("INSTEAD")) { r.Instead = true; i += 2; } else i++;
+            while (!t[i].Is("AS")) { if (t[i].K == K.Word) r.Events.Add(t[i].V); i++; }
+            r.Body = new Parser(t) { P = i + 1 }.Block(false);
+            return r;
+        }
         if (what is "PROC" or "PROCEDURE")
         {
             int e = i; int d = 0;
@@ -797,9 +876,8 @@ class Engine
             Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
             return;
         }
-        if (what == "TRIGGER") return;
         var body = string.Join(" ", t.Skip(s.A).Take(s.B - s.A).Select(x => x.ToString()));
-        var kind = what.StartsWith("PROC") ? "P" : ParseRoutine(Lexer.Lex(body)).Kind;
+        var kind = what.StartsWith("PROC") ? "P" : what == "TRIGGER" ? "TR" : ParseRoutine(Lexer.Lex(body)).Kind;
         if (!alter && RoutineKind(name) != null) throw new SqlError(2714, $"There is already an object named '{name}' in the database.");
         Scalar("INSERT OR REPLACE INTO main.__procs (name, kind, body) VALUES (@n, @k, @b)", ("@n", name), ("@k", kind), ("@b", body));
     }
@@ -873,6 +951,7 @@ class Engine
     {
         var t = s.T; int a = s.A, b = s.B;
         var first = t[a];
+        if ((first.Is("CREATE") || first.Is("ALTER") || first.Is("DROP")) && (t[a + 1].Is("LOGIN") || t[a + 1].Is("USER") || t[a + 1].Is("ROLE") || t[a + 1].Is("SCHEMA"))) return;
         if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
         {
             var name = Translator.NameText(t[a + 2]); var nm = t[a + 2].Last;
@@ -1145,6 +1224,7 @@ class Engine
         F("tsql_object_id", a => S(a[0], s => ObjectId(s)), false);
         F("tsql_ident_current", a => S(a[0], s => Scalar("SELECT seq FROM sqlite_sequence WHERE name = @n", ("@n", s.Split('.')[^1].Trim('[', ']')))), false);
         F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar($"SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);
+        F("tsql_updated", a => updatedCols == null || updatedCols.Contains(Conv.ToStr(a[0]) ?? "") ? 1L : 0L, false);
         F("tsql_udf", a => CallFunction((string)a[0], a.Skip(1).ToArray()), false);
         F("tsql_dateadd", a => a[2] == null || a[1] == null ? null : Conv.DateStr(DateAdd((string)a[0], Conv.ToDouble(a[1]), Conv.ToDate(a[2]))));
         F("tsql_datediff", a => a[1] == null || a[2] == null ? null : DateDiff((string)a[0], Conv.ToDate(a[1]), Conv.ToDate(a[2])));
@@ -1202,7 +1282,7 @@ class Parser
     static readonly HashSet<string> Starters = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","INSERT","UPDATE","DELETE","DECLARE","SET","IF","ELSE","WHILE","BEGIN","END","RETURN","EXEC","EXECUTE","CREATE","DROP","ALTER","PRINT",
         "TRUNCATE","WITH","USE","BREAK","CONTINUE","GOTO","RAISERROR","THROW","COMMIT","ROLLBACK","SAVE","MERGE","OPEN","FETCH","CLOSE","DEALLOCATE",
-        "GRANT","DENY","REVOKE","BACKUP","RESTORE","WAITFOR" };
+        "GRANT","DENY","REVOKE","BACKUP","RESTORE","WAITFOR","ENABLE","DISABLE" };
 
     public List<Stmt> Block(bool batch)
     {
@@ -1322,6 +1402,8 @@ class Parser
             else if (v == "IF" && (prev.Is("TABLE") || prev.Is("VIEW") || prev.Is("PROCEDURE") || prev.Is("PROC") || prev.Is("FUNCTION") || prev.Is("INDEX"))) continue;
             else if (first is "GRANT" or "DENY" or "REVOKE" && (prev.Is("GRANT") || prev.Is("DENY") || prev.Is("REVOKE") || prev.IsOp(","))) continue;
             else if (v == "SET" && first == "MERGE") continue;
+            else if ((v == "ENABLE" || v == "DISABLE") && first == "ALTER") continue;
+            else if (v == "WITH" && (first == "CREATE" || first == "ALTER")) continue;
             else if ((v == "UPDATE" || v == "DELETE" || v == "INSERT") && first == "MERGE") continue;
             return j;
         }

@@ -245,7 +245,7 @@ class Translator
                 if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
                 itemStart = true; EndItem(); pieces.Add((",", 3)); itemStartPiece = pieces.Count; continue;
             }
-            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT")))
+            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT") || (t.Is("UPDATE") && i > 0)))
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
                 lastCast = null;
@@ -327,6 +327,8 @@ class Translator
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
         if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
+        if (parts.Count == 3 && (parts[1].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[1].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) parts.RemoveAt(0);
+        if (parts.Count == 3 && parts[0] != "" && parts[1] == "" && parts[2].StartsWith("sp_")) parts.RemoveAt(0);
         if (parts.Count == 3)
         {
             var db = eng.AttachDb(parts[0]);
@@ -361,6 +363,7 @@ class Translator
         }
         switch (fn.ToLowerInvariant())
         {
+            case "update": return $"tsql_updated('{TypeText(kids)}')";
             case "cast":
                 {
                     int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
