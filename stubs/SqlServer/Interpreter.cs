@@ -121,6 +121,7 @@ class Engine
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_tables\" AS SELECT 'db' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'V' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sysobjects WHERE xtype IN ('U','V')");
         foreach (var v in new[] { "syslogins", "sysusers", "sys_syslogins", "sys_sysusers", "sys_server_principals", "sys_database_principals", "sys_sql_logins" })
             Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"tempdb_sysobjects\" AS SELECT name, 'U' AS xtype, 'U' AS type, rowid AS id, rowid AS object_id FROM sqlite_temp_master WHERE type = 'table'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
     }

@@ -327,6 +327,7 @@ class Translator
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
         if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
+        if (parts.Count >= 2 && parts[0].Equals("tempdb", StringComparison.OrdinalIgnoreCase) && parts[^1].ToLowerInvariant() is "sysobjects" or "objects" or "tables") return "\"tempdb_sysobjects\"";
         if (parts.Count == 3 && (parts[1].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[1].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) parts.RemoveAt(0);
         if (parts.Count == 3 && parts[0] != "" && parts[1] == "" && parts[2].StartsWith("sp_")) parts.RemoveAt(0);
         if (parts.Count == 3)
