@@ -33,6 +33,7 @@ enum Flow { Normal, Break, Continue, Return }
 class Engine
 {
     public string DbName, User; readonly string loginDb;
+    public Func<bool> Cancelled = () => false;
     SqliteConnection cn;
     readonly Translator tr;
     Frame frame = new();
@@ -267,7 +268,7 @@ class Engine
     {
         Program.Trace("batch: " + sql);
         try { RunBatchCore(sql, f ?? new Frame(), o); }
-        catch (Exception e) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); }
+        catch (Exception e) when (e is not CancelledException) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); }
     }
 
     void RunBatchCore(string sql, Frame f, Output o)
@@ -323,7 +324,7 @@ class Engine
             status = CallProc(name, args.Select(a => (a.Name, a.Value, a.Output)).ToList(), outVals, o);
             return outVals.ToDictionary(k => k.Key.ToLowerInvariant(), k => k.Value);
         }
-        catch (Exception e) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
+        catch (Exception e) when (e is not CancelledException) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
     }
 
     readonly Dictionary<int, (string decl, string sql)> prepared = new();
@@ -379,6 +380,7 @@ class Engine
     {
         foreach (var s in ss)
         {
+            if (Cancelled()) throw new CancelledException();
             Flow fl;
             try
             {
@@ -417,7 +419,7 @@ class Engine
             case "try":
                 tryDepth++;
                 try { var fl = RunStmts(s.Body, o); tryDepth--; return fl; }
-                catch (Exception e) { tryDepth--; lastError = e as SqlError ?? new SqlError(50000, e.Message); return RunStmt(s.Else, o); }
+                catch (Exception e) when (e is not CancelledException) { tryDepth--; lastError = e as SqlError ?? new SqlError(50000, e.Message); return RunStmt(s.Else, o); }
             case "declare": Declare(t, s.A + 1, s.B); return Flow.Normal;
             case "set": Set(t, s.A + 1, s.B); return Flow.Normal;
             case "exec": case "execute": Execute(t, s.A + 1, s.B, o); return Flow.Normal;

@@ -171,6 +171,25 @@ class TdsSession
     readonly Dictionary<int, Smp> smp = new();
     bool mars;
     readonly Smp plain = new();
+    readonly Queue<byte[]> stash = new();
+    int curSid; long lastCheck;
+
+    // Called while a request runs: has the client sent an attention (cancel) for it?
+    bool Attention()
+    {
+        long now = Environment.TickCount64;
+        if (now - lastCheck < 100) return false;
+        lastCheck = now;
+        while (s.DataAvailable)
+        {
+            var (sid, pkt) = ReadPacket();
+            if (pkt == null) return false;
+            if (pkt[0] == 6 && sid == curSid) return true;
+            if (mars) { var st = smp[sid]; st.In.InsertRange(0, pkt); } else stash.Enqueue(pkt);
+            if (mars) break;
+        }
+        return false;
+    }
 
     (int sid, int type, byte[] data, bool reset)? ReadMessage()
     {
@@ -195,6 +214,7 @@ class TdsSession
                     var i = kv.Value.In;
                     if (i.Count >= 8 && i.Count >= ((i[2] << 8) | i[3])) { int n = (i[2] << 8) | i[3]; var p = i.GetRange(0, n).ToArray(); i.RemoveRange(0, n); return (kv.Key, p); }
                 }
+            if (stash.Count > 0) return (0, stash.Dequeue());
             var first = new byte[1];
             if (!ReadFull(first, 1)) return (0, null);
             if (first[0] == 0x53) { mars = true; if (!ReadSmp()) return (0, null); continue; }
@@ -271,7 +291,7 @@ class TdsSession
                 var m = ReadMessage();
                 if (m == null) break;
                 var (sid, type, data, reset) = m.Value;
-                var w = new TdsWriter();
+                var w = new TdsWriter(); curSid = sid;
                 if (reset && Eng != null) Eng.Reset();
                 switch (type)
                 {
@@ -314,7 +334,7 @@ class TdsSession
         string Field(int at) { int o = BitConverter.ToUInt16(d, at), n = BitConverter.ToUInt16(d, at + 2); return Encoding.Unicode.GetString(d, o, n * 2); }
         string user = Field(40), db = Field(68);
         if (db == "") db = "master";
-        try { Eng = new Engine(db, user); }
+        try { Eng = new Engine(db, user) { Cancelled = Attention }; }
         catch (Exception e)
         {
             w.Message(true, 4060, 1, 11, $"Cannot open database \"{db}\" requested by the login. The login failed. ({e.Message})", "", 1);
@@ -340,7 +360,8 @@ class TdsSession
         if (NewHeaders) r.SkipAllHeaders();
         string sql = Encoding.Unicode.GetString(d, r.P, d.Length - r.P);
         var o = new Output(w, this);
-        Eng.RunBatch(sql, null, o);
+        try { Eng.RunBatch(sql, null, o); }
+        catch (CancelledException) { w.Ms.SetLength(0); w.Done(0xFD, 0x20, 0); return; }
         o.Finish(false);
     }
 
@@ -359,7 +380,9 @@ class TdsSession
             while (!r.End && r.B[r.P] != 0x80 && r.B[r.P] != 0xFF && r.B[r.P] != 0xFE)
                 ps.Add(ReadParam(r));
             var o = new Output(w, this);
-            var outs = Eng.RunRpc(name, ps, o, out int? status);
+            Dictionary<string, object> outs; int? status;
+            try { outs = Eng.RunRpc(name, ps, o, out status); }
+            catch (CancelledException) { w.Ms.SetLength(0); w.Done(0xFD, 0x20, 0); return; }
             o.Flush();
             if (status != null) { w.U8(0x79); w.I32(status.Value); }
             for (int i = 0; i < ps.Count; i++)
@@ -557,6 +580,8 @@ class Output
     public void Flush() { }
     public void Finish(bool proc) => w.Done(proc ? 0xFE : 0xFD, error ? 2 : 0, 0);
 }
+
+class CancelledException : Exception { }
 
 class SqlError : Exception
 {
