@@ -66,6 +66,7 @@ class Engine
             cn.Open();
             Register();
             Exec("PRAGMA journal_mode=WAL");
+            Exec("PRAGMA foreign_keys=ON");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
@@ -81,14 +82,17 @@ class Engine
         inSchema = true;
         foreach (var f in Directory.GetFiles(Program.SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x), StringComparer.Ordinal))
         {
+            int n = 0, bad = 0;
             var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             foreach (var b in batches)
             {
                 if (b.Trim() == "") continue;
                 var o = new Output(new TdsWriter(), null);
-                try { RunBatchCore(b, new Frame(), o); }
-                catch (Exception e) { Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
+                n++;
+                try { RunBatchCore(b, new Frame(), o); if (o.HadError) bad++; }
+                catch (Exception e) { bad++; Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
             }
+            Console.WriteLine($"{DbName}: {Path.GetFileName(f)}: {n} batches, {bad} with errors");
         }
         inSchema = false;
     }
@@ -1355,7 +1359,7 @@ class Parser
             case "BREAK": case "CONTINUE": s.Kind = k.ToLowerInvariant(); s.B = ++P; return s;
             case "RETURN":
                 s.Kind = "return";
-                s.B = P + 1 < t.Count && !(t[P + 1].K == K.Word && Starters.Contains(t[P + 1].V) && !t[P + 1].Is("SELECT")) && !t[P + 1].IsOp(";") ? End(P, "RETURN") : P + 1;
+                s.B = P + 1 < t.Count && !(t[P + 1].K == K.Word && Starters.Contains(t[P + 1].V)) && !t[P + 1].IsOp(";") ? End(P, "RETURN") : P + 1;
                 P = s.B; return s;
         }
         s.Kind = k.ToLowerInvariant();

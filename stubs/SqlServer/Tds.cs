@@ -554,6 +554,7 @@ class Output
     public int Depth;
     public List<object[]> Capture;
     bool error;
+    public bool HadError => error;
     public Output(TdsWriter w, TdsSession s) { this.w = w; sess = s; }
     public void Result(List<Col> cols, List<object[]> rows, bool hasCount)
     {
