@@ -292,22 +292,31 @@ class TdsSession
                 if (m == null) break;
                 var (sid, type, data, reset) = m.Value;
                 var w = new TdsWriter(); curSid = sid;
-                if (reset && Eng != null) Eng.Reset();
-                switch (type)
+                try
                 {
-                    case 0x12: PreLogin(data, w); break;
-                    case 0x10: if (!Login(data, w)) { Send(sid, 4, w.Ms.ToArray()); return; } break;
-                    case 0x01: Batch(data, w); break;
-                    case 0x03: Rpc(data, w); break;
-                    case 0x0E: TranMgr(data, w); break;
-                    case 0x06: w.Done(0xFD, 0x20, 0); break;
-                    default: w.Message(true, 50000, 1, 16, "Unsupported TDS message " + type, "", 1); w.Done(0xFD, 2, 0); break;
+                    if (reset && Eng != null) Eng.Reset();
+                    switch (type)
+                    {
+                        case 0x12: PreLogin(data, w); break;
+                        case 0x10: if (!Login(data, w)) { Send(sid, 4, w.Ms.ToArray()); return; } break;
+                        case 0x01: Batch(data, w); break;
+                        case 0x03: Rpc(data, w); break;
+                        case 0x0E: TranMgr(data, w); break;
+                        case 0x06: w.Done(0xFD, 0x20, 0); break;
+                        default: w.Message(true, 50000, 1, 16, "Unsupported TDS message " + type, "", 1); w.Done(0xFD, 2, 0); break;
+                    }
+                }
+                catch (Exception e) when (e is not IOException && e is not SocketException)
+                {
+                    Console.Error.WriteLine(e);
+                    w = new TdsWriter(); w.Message(true, 50000, 1, 16, e.Message, "", 1); w.Done(0xFD, 2, 0);
                 }
                 Send(sid, 4, w.Ms.ToArray());
             }
         }
         catch (IOException) { }
         catch (SocketException) { }
+        catch (Exception e) { Console.Error.WriteLine(e); }
         finally { Eng?.Close(); s.Close(); }
     }
 

@@ -262,7 +262,9 @@ class Translator
                 case K.Str: pieces.Add(("'" + t.V.Replace("'", "''") + "'", 0)); break;
                 case K.Num: pieces.Add((t.V, 0)); break;
                 case K.Blob: pieces.Add(("X'" + (t.V.Length % 2 == 1 ? "0" : "") + t.V + "'", 0)); break;
-                case K.Var: pieces.Add((VarSql(t.V), 0)); break;
+                case K.Var:
+                    if (inList && t.V.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) { itemOps++; itemCast = "decimal(38,0)"; }
+                    pieces.Add((VarSql(t.V), 0)); break;
                 case K.Op:
                     pieces.Add((t.V == "!<" ? ">=" : t.V == "!>" ? "<=" : t.V, t.V == "+" ? 1 : t.V == "-" ? 2 : t.V is "*" or "/" or "%" ? 4 : 3)); break;
             }
@@ -362,6 +364,7 @@ class Translator
             if (kind == "FN") return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
             if (kind == "IF" || kind == "TF") return Quote(eng.Materialize(fn, args.Select(a => Emit(a, false)).ToList(), cur));
         }
+        if (fn.ToLowerInvariant() is "scope_identity" or "ident_current") lastCast = "decimal(38,0)";
         switch (fn.ToLowerInvariant())
         {
             case "update": return $"tsql_updated('{TypeText(kids)}')";
