@@ -245,8 +245,10 @@ class Engine
         catch { return null; }
     }
 
+    [ThreadStatic] static SqlError funcError;
     static SqlError Map(SqliteException e, string sql)
     {
+        if (funcError != null && e.Message.Contains(funcError.Message)) { var fe = funcError; funcError = null; return fe; }
         string m = e.Message; int p = m.IndexOf("'"); m = p >= 0 && m.StartsWith("SQLite Error") ? m[(p + 1)..].TrimEnd('.', '\'') : m;
         Console.Error.WriteLine($"SQL error: {m}\n  in: {sql}");
         string Tail(string k) { int i = m.IndexOf(k); return i < 0 ? "" : m[(i + k.Length)..].Trim(); }
@@ -1173,7 +1175,11 @@ class Engine
     void Register()
     {
         cn.CreateCollation("TSQL", (x, y) => string.Compare(x.TrimEnd(' '), y.TrimEnd(' '), StringComparison.OrdinalIgnoreCase));
-        void F(string name, Func<object[], object> f, bool det = true) => cn.CreateFunction(name, (object[] a) => f(a.Select(v => v is DBNull ? null : v).ToArray()), det);
+        void F(string name, Func<object[], object> f, bool det = true) => cn.CreateFunction(name, (object[] a) =>
+        {
+            try { return f(a.Select(v => v is DBNull ? null : v).ToArray()); }
+            catch (SqlError e) { funcError = e; throw; }
+        }, det);
         object S(object v, Func<string, object> f) => v == null ? null : f(Conv.ToStr(v));
         F("tsql_add", a => Conv.Add(a[0], a[1]));
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));

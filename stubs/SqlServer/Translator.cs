@@ -245,7 +245,7 @@ class Translator
                 if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
                 itemStart = true; EndItem(); pieces.Add((",", 3)); itemStartPiece = pieces.Count; continue;
             }
-            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT") || (t.Is("UPDATE") && i > 0)))
+            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && !IsHintGroup(next) && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT") || (t.Is("UPDATE") && i > 0)))
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
                 lastCast = null;
@@ -361,7 +361,7 @@ class Translator
         if (name.K == K.Name && name.Parts.Count >= 2)
         {
             var kind = eng.RoutineKind(fn);
-            if (kind == "FN") return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
+            if (kind == "FN" || (kind == null && !Funcs.ContainsKey(fn) && name.Parts.Count == 2 && name.Parts[0].V.Equals("dbo", StringComparison.OrdinalIgnoreCase))) return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
             if (kind == "IF" || kind == "TF") return Quote(eng.Materialize(fn, args.Select(a => Emit(a, false)).ToList(), cur));
         }
         if (fn.ToLowerInvariant() is "scope_identity" or "ident_current") lastCast = "decimal(38,0)";
