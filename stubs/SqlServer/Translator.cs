@@ -259,7 +259,9 @@ class Translator
                 case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
                 case K.QId: pieces.Add((Quote(t.V), 0)); break;
                 case K.Name: pieces.Add((NameSql(t), 0)); break;
-                case K.Str: pieces.Add(("'" + t.V.Replace("'", "''") + "'", 0)); break;
+                case K.Str:
+                    bool asAlias = i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && ns[i - 1].T.Is("AS");
+                    pieces.Add(("'" + t.V.Replace("'", "''") + "'" + (asAlias ? "" : " COLLATE TSQL"), 0)); break;
                 case K.Num: pieces.Add((t.V, 0)); break;
                 case K.Blob: pieces.Add(("X'" + (t.V.Length % 2 == 1 ? "0" : "") + t.V + "'", 0)); break;
                 case K.Var:
