@@ -1076,6 +1076,7 @@ class Engine
         {
             rowCount = r.Rows.Count;
             if (!q.Star) foreach (var (i, ty) in q.Hints) if (i < r.Decls.Count && r.Decls[i] == null) r.Decls[i] = ty;
+            if (!q.Star) foreach (var (i, ty) in q.Weak) if (i < r.Decls.Count && r.Decls[i] == null && r.Rows.All(x => x[i] == null)) r.Decls[i] = ty;
             o.Result(Conv.Columns(r.Names, r.Decls, r.Rows), r.Rows, !noCount);
         }
         else

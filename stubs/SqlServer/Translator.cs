@@ -122,7 +122,7 @@ class Translated
     public List<string> Assign = new();
     public string Into;
     public HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
-    public Dictionary<int, string> Hints = new();
+    public Dictionary<int, string> Hints = new(), Weak = new();
     public bool Star;
 }
 
@@ -192,15 +192,16 @@ class Translator
         string limit = null, alias = null;
         bool inList = false;
         bool itemStart = false;
-        int item = 0, itemOps = 0, itemStartPiece = 0; string itemCast = null; bool listDone = false;
+        int item = 0, itemOps = 0, itemStartPiece = 0; string itemCast = null, itemWeak = null; bool listDone = false;
         void EndItem()
         {
             if (top && !listDone && itemOps == 1 && itemCast != null) cur.Hints[item] = itemCast;
+            if (top && !listDone && itemOps == 1 && itemWeak != null) cur.Weak[item] = itemWeak;
             var ps = pieces.Skip(itemStartPiece).Where(p => p.s != ",").ToList();
             bool named = ps.Any(p => p.s.Equals("AS", StringComparison.OrdinalIgnoreCase) || p.s.StartsWith("AS \"")) || (ps.Count >= 2 && ps[^1].k == 0 && ps[^2].k == 0);
             bool col = ps.Count == 1 && (ps[0].s.EndsWith("*") || ps[0].k == 0) && (char.IsLetter(ps[0].s[0]) || ps[0].s[0] is '"' or '_' || ps[0].s.EndsWith("*")) && !ps[0].s.Contains('(');
             if (top && !listDone && !named && !col && ps.Count > 0) { pieces.Add(("AS \"\"", 3)); }
-            item++; itemOps = 0; itemCast = null; itemStartPiece = pieces.Count;
+            item++; itemOps = 0; itemCast = itemWeak = null; itemStartPiece = pieces.Count;
         }
         for (int i = 0; i < ns.Count; i++)
         {
@@ -248,9 +249,10 @@ class Translator
             if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && !IsHintGroup(next) && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT") || (t.Is("UPDATE") && i > 0)))
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
-                lastCast = null;
-                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++;
-                if (inList) { itemOps++; itemCast = lastCast; }
+                lastCast = lastWeak = null;
+                var callText = table ? null : Call(t, next.Kids);
+                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : callText, 0)); i++;
+                if (inList) { itemOps++; itemCast = lastCast; itemWeak = lastWeak ?? WeakType(t.Last); }
                 continue;
             }
             if (inList && t.K == K.Op) itemOps++;
@@ -355,9 +357,26 @@ class Translator
 
     public static string TypeText(List<Node> ns) => string.Concat(ns.Select(n => n.Group ? "(" + string.Join(",", Args(n.Kids).Select(a => TypeText(a))) + ")" : n.T.V));
 
-    string lastCast;
+    string lastCast, lastWeak;
+    // The type SQL Server gives a function's result, for result columns that have no value to tell.
+    static string WeakType(string fn) => fn.ToLowerInvariant() switch
+    {
+        "count" or "len" or "charindex" or "datediff" or "datepart" or "year" or "month" or "day" or "row_number" or "rank" or "patindex" => "int",
+        "sum" or "avg" or "round" or "abs" => "float",
+        "getdate" or "dateadd" or "sysdatetime" => "datetime",
+        "isnull" or "coalesce" or "min" or "max" or "iif" or "nullif" => null,
+        _ => "nvarchar"
+    };
     string Call(Tok name, List<Node> kids)
     {
+        var r = CallText(name, kids, out var cast, out var weak);
+        lastCast = cast; lastWeak = weak;
+        return r;
+    }
+
+    string CallText(Tok name, List<Node> kids, out string cast, out string weak)
+    {
+        cast = weak = null;
         string fn = name.Last;
         var args = Args(kids);
         if (name.K == K.Name && name.Parts.Count >= 2)
@@ -366,7 +385,9 @@ class Translator
             if (kind == "FN" || (kind == null && !Funcs.ContainsKey(fn) && name.Parts.Count == 2 && name.Parts[0].V.Equals("dbo", StringComparison.OrdinalIgnoreCase))) return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
             if (kind == "IF" || kind == "TF") return Quote(eng.Materialize(fn, args.Select(a => Emit(a, false)).ToList(), cur));
         }
-        if (fn.ToLowerInvariant() is "scope_identity" or "ident_current") lastCast = "decimal(38,0)";
+        if (fn.ToLowerInvariant() is "scope_identity" or "ident_current") cast = "decimal(38,0)";
+        if (fn.ToLowerInvariant() is "isnull" or "coalesce" && args.Count > 1 && args[^1].Count == 1 && args[^1][0].T is { } lt)
+            weak = lt.K == K.Str ? "nvarchar" : lt.K == K.Num ? (lt.V.Contains('.') ? "float" : "int") : null;
         switch (fn.ToLowerInvariant())
         {
             case "update": return $"tsql_updated('{TypeText(kids)}')";
@@ -374,12 +395,12 @@ class Translator
                 {
                     int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
                     if (at < 0) break;
-                    lastCast = TypeText(kids.Skip(at + 1).ToList());
+                    cast = TypeText(kids.Skip(at + 1).ToList());
                     return $"tsql_convert('{TypeText(kids.Skip(at + 1).ToList())}', {Emit(kids.Take(at).ToList(), false)})";
                 }
             case "convert":
                 if (args.Count < 2) break;
-                lastCast = TypeText(args[0]);
+                cast = TypeText(args[0]);
                 return $"tsql_convert('{TypeText(args[0])}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
             case "dateadd": case "datediff": case "datepart": case "datename":
                 if (args.Count < 2) break;
