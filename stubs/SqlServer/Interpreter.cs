@@ -1183,6 +1183,12 @@ class Engine
         }, det);
         object S(object v, Func<string, object> f) => v == null ? null : f(Conv.ToStr(v));
         F("tsql_add", a => Conv.Add(a[0], a[1]));
+        F("tsql_div", a =>
+        {
+            if (a[0] == null || a[1] == null) return null;
+            if (Conv.ToDouble(a[1]) == 0) throw new SqlError(8134, "Divide by zero error encountered.");
+            return a[0] is long x && a[1] is long y ? (object)(x / y) : Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
+        });
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
         F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
         F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
@@ -1212,11 +1218,11 @@ class Engine
             bool trunc = a.Length > 2 && a[2] != null && Conv.ToLong(a[2]) != 0;
             double p = Math.Pow(10, n);
             double r = trunc ? Math.Truncate(x * p) / p : Math.Round(x * p, MidpointRounding.AwayFromZero) / p;
-            return a[0] is long ? (long)r : r;
+            return a[0] is long ? (object)(long)r : r;
         });
         F("tsql_ceiling", a => a[0] == null ? null : (long)Math.Ceiling(Conv.ToDouble(a[0])));
         F("tsql_floor", a => a[0] == null ? null : (long)Math.Floor(Conv.ToDouble(a[0])));
-        F("tsql_power", a => a[0] == null ? null : Math.Pow(Conv.ToDouble(a[0]), Conv.ToDouble(a[1])) is var p && a[0] is long && p == Math.Floor(p) ? (long)p : p);
+        F("tsql_power", a => a[0] == null ? null : Math.Pow(Conv.ToDouble(a[0]), Conv.ToDouble(a[1])) is var p && a[0] is long && p == Math.Floor(p) ? (object)(long)p : p);
         F("tsql_sqrt", a => a[0] == null ? null : Math.Sqrt(Conv.ToDouble(a[0])));
         F("tsql_square", a => a[0] == null ? null : Conv.ToDouble(a[0]) * Conv.ToDouble(a[0]));
         F("tsql_sign", a => a[0] == null ? null : (long)Math.Sign(Conv.ToDouble(a[0])));

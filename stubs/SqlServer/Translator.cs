@@ -287,19 +287,26 @@ class Translator
         void Flush()
         {
             if (seg.Count == 0) return;
-            bool plus = false;
+            bool plus = false, div = seg.Any(p => p.k == 4 && p.s == "/");
             for (int j = 1; j < seg.Count; j++) if (seg[j].k == 1 && seg[j - 1].k == 0) plus = true;
-            if (!plus) { foreach (var p in seg) sb.Append(p.s).Append(' '); seg.Clear(); return; }
-            string acc = null, op = null; var term = new StringBuilder();
+            if (!plus && !div) { foreach (var p in seg) sb.Append(p.s).Append(' '); seg.Clear(); return; }
+            string acc = null, op = null; var term = new List<(string s, int k)>();
             void Term()
             {
-                string x = term.ToString().Trim(); term.Clear();
-                acc = acc == null ? x : op == "+" ? $"tsql_add({acc}, {x})" : $"({acc}) - ({x})";
+                string t = null, gop = null, pend = "";
+                foreach (var p in term)
+                {
+                    if (p.k == 4) gop = p.s;
+                    else if (p.k != 0) pend += p.s + " ";
+                    else { var x = pend + p.s; pend = ""; t = t == null ? x : gop == "/" ? $"tsql_div({t}, {x})" : $"({t}) {gop} {x}"; }
+                }
+                term.Clear(); t = (t ?? "") + (pend != "" ? " " + pend : "");
+                acc = acc == null ? t : op == "+" ? $"tsql_add({acc}, {t})" : $"({acc}) - ({t})";
             }
             for (int j = 0; j < seg.Count; j++)
             {
-                if ((seg[j].k == 1 || seg[j].k == 2) && j > 0 && seg[j - 1].k == 0 && term.Length > 0) { Term(); op = seg[j].s; }
-                else term.Append(seg[j].s).Append(' ');
+                if ((seg[j].k == 1 || seg[j].k == 2) && j > 0 && seg[j - 1].k == 0 && term.Count > 0) { Term(); op = seg[j].s; }
+                else term.Add(seg[j]);
             }
             Term();
             sb.Append(acc).Append(' '); seg.Clear();
