@@ -697,7 +697,8 @@ class Engine
             var sql = Conv.ToStr(Eval(t, a, b));
             RunDynamic(sql, o); return;
         }
-        string name = t[a].Last;
+        string name = t[a].K == K.Var ? Conv.ToStr(Eval(t, a, a + 1)) : t[a].Last;
+        if (t[a].K == K.Var) name = StripName(name);
         var args = new List<(string name, object value, bool output)>();
         var outVars = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
         int pos = 0;
@@ -953,6 +954,25 @@ class Engine
         }
         return "(" + string.Join(", ", outCols) + ")";
     }
+    // Date columns keep one text form (as SQL Server converts on the way in), so they compare and sort as dates.
+    void DateTriggers(string table, bool temp)
+    {
+        var cols = new List<(string n, string ty)>();
+        using (var c = cn.CreateCommand())
+        {
+            c.CommandText = $"SELECT name, type FROM pragma_table_info(@t{(temp ? ", 'temp'" : "")})"; c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader(); while (r.Read()) cols.Add((r.GetString(0), r.GetString(1)));
+        }
+        foreach (var (n, ty) in cols)
+        {
+            var bn = Conv.ParseType(ty).name;
+            if (bn is not ("datetime" or "smalldatetime" or "date" or "datetime2")) continue;
+            string tq = Translator.Quote(table), cq = Translator.Quote(n), conv = $"tsql_convert('{bn}', NEW.{cq})";
+            foreach (var ev in new[] { "INSERT", $"UPDATE OF {cq}" })
+                Exec($"CREATE {(temp ? "TEMP " : "")}TRIGGER IF NOT EXISTS {Translator.Quote("__dt_" + table + "_" + n + "_" + ev[0])} AFTER {ev} ON {tq} FOR EACH ROW WHEN NEW.{cq} IS NOT NULL AND NEW.{cq} IS NOT {conv} BEGIN UPDATE {tq} SET {cq} = {conv} WHERE rowid = NEW.rowid; END");
+        }
+    }
+
     static int Close(List<Tok> t, int open) { int d = 0, j = open; do { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")")) d--; j++; } while (d > 0 && j < t.Count); return j; }
 
     // ---- plain statements: DDL and queries ----
@@ -966,6 +986,7 @@ class Engine
             var name = Translator.NameText(t[a + 2]); var nm = t[a + 2].Last;
             bool temp = nm.StartsWith("#");
             Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b, out _)}");
+            DateTriggers(nm, temp);
             if (temp && frame.Proc != "") frame.Temps.Add(nm);
             return;
         }
@@ -1014,6 +1035,7 @@ class Engine
                 {
                     var body = TableBody(t, x, y, out _);
                     Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
+                    DateTriggers(t[a + 2].Last, false);
                 }
             }
             else if (t[k].Is("ADD") && TopLevel(t, k, b, "DEFAULT") is int df && df > 0 && TopLevel(t, df, b, "FOR") is int fo && fo > 0)
