@@ -203,7 +203,7 @@ class Engine
             if (v.StartsWith("@__"))
                 val = v[3..].ToLowerInvariant() switch
                 {
-                    "rowcount" => rowCount, "fetch_status" => (long)fetchStatus, "trancount" => (long)tranCount, "error" => (long)(lastError?.Number ?? 0),
+                    "rowcount" => rowCount, "fetch_status" => (long)fetchStatus, "trancount" => (long)tranCount, "error" => (long)errNo,
                     "spid" => 51L, "version" => "Microsoft SQL Server (stand-in on SQLite)", "servername" => "SQLSTANDIN", "language" => "us_english", "nestlevel" => 1L,
                     _ => null
                 };
@@ -381,7 +381,7 @@ class Engine
     }
 
     // ---- statements ----
-    int tryDepth;
+    int tryDepth, errNo; bool xactAbort;
     Flow RunStmts(List<Stmt> ss, Output o)
     {
         foreach (var s in ss)
@@ -393,10 +393,12 @@ class Engine
                 try { fl = RunStmt(s, o); }
                 catch (ArgumentOutOfRangeException) { throw new SqlError(102, $"Incorrect syntax near '{s.T[Math.Min(s.B, s.T.Count) - 1]}'."); }
             }
-            catch (SqlError e) when (tryDepth == 0 && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
+            catch (SqlError e) when (tryDepth == 0 && !xactAbort && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
             {
-                lastError = e; o.Error(e); fl = Flow.Normal;
+                lastError = e; o.Error(e); fl = Flow.Normal; errNo = e.Number; continue;
             }
+            catch (SqlError e) { errNo = e.Number; if (xactAbort && tryDepth == 0 && tranCount > 0 && !e.Raised) Rollback(); throw; }
+            if (s.Kind is not ("block" or "if" or "while" or "try")) errNo = 0;
             if (fl != Flow.Normal) return fl;
         }
         return Flow.Normal;
@@ -439,7 +441,10 @@ class Engine
             case "use": if (inSchema) return Flow.Normal; Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
-            case "grant": case "deny": case "revoke": case "goto": case "waitfor": return Flow.Normal;
+            case "waitfor":
+                if (t[s.A + 1].Is("DELAY") && TimeSpan.TryParse(Conv.ToStr(Eval(t, s.A + 2, s.B)), out var delay)) Thread.Sleep(delay);
+                return Flow.Normal;
+            case "grant": case "deny": case "revoke": case "goto": return Flow.Normal;
             case "backup": case "restore": Backup(s); return Flow.Normal;
             case "end": case "else": throw new SqlError(156, $"Incorrect syntax near the keyword '{t[s.A].V}'.");
         }
@@ -595,6 +600,7 @@ class Engine
         if (t[a].K != K.Var)
         {
             if (t[a].Is("NOCOUNT")) noCount = t[a + 1].Is("ON");
+            if (t[a].Is("XACT_ABORT")) xactAbort = t[a + 1].Is("ON");
             return;
         }
         string v = t[a].V; string op = t[a + 1].V;
