@@ -324,6 +324,7 @@ class Engine
                 case "sp_execute": ExecPrepared((int)Conv.ToLong(ps[0].Value), ps.Skip(1), f, o); return new();
                 case "sp_unprepare": return new();
             }
+            foreach (var p in ps) if (p.Name != "" && !p.Name.StartsWith("@")) p.Name = "@" + p.Name;
             var args = ps.Select(p => (p.Name, p.Value, p.Output)).ToList();
             var outVals = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             frame = f; output = o;
@@ -583,6 +584,7 @@ class Engine
             }
             if (i < y && t[i].Is("TABLE"))
             {
+                if (frame.TableVars.ContainsKey(v)) continue;
                 string name = v + "_" + (++tempSeq);
                 frame.TableVars[v] = name;
                 Exec($"CREATE TEMP TABLE {Translator.Quote(name)} {TableBody(t, i + 1, y, out _)}");
@@ -590,7 +592,7 @@ class Engine
             }
             int te = TypeEnd(t, i, y);
             frame.Types[v] = TypeStr(t, i, te);
-            frame.Vars[v] = null;
+            if (!frame.Vars.ContainsKey(v)) frame.Vars[v] = null;
             if (te < y && t[te].IsOp("=")) Assign(v, Eval(t, te + 1, y));
         }
     }
