@@ -180,15 +180,19 @@ class TdsSession
         long now = Environment.TickCount64;
         if (now - lastCheck < 100) return false;
         lastCheck = now;
-        while (s.DataAvailable)
+        if (!mars)
         {
-            var (sid, pkt) = ReadPacket();
-            if (pkt == null) return false;
-            if (pkt[0] == 6 && sid == curSid) return true;
-            if (mars) { var st = smp[sid]; st.In.InsertRange(0, pkt); } else stash.Enqueue(pkt);
-            if (mars) break;
+            if (!s.DataAvailable) return false;
+            var (_, pkt) = ReadPacket();
+            if (pkt != null && pkt[0] == 6) return true;
+            if (pkt != null) stash.Enqueue(pkt);
+            return false;
         }
-        return false;
+        var one = new byte[1];
+        while (s.DataAvailable) { if (!ReadFull(one, 1) || one[0] != 0x53 || !ReadSmp()) return false; }
+        if (!smp.TryGetValue(curSid, out var st) || st.In.Count < 8 || st.In[0] != 6) return false;
+        st.In.RemoveRange(0, Math.Min(st.In.Count, (st.In[2] << 8) | st.In[3]));
+        return true;
     }
 
     (int sid, int type, byte[] data, bool reset)? ReadMessage()
