@@ -25,6 +25,7 @@ class Routine
     public string Kind = "P", Name = "", RetType = "", TableVar;
     public List<(string name, string type, List<Tok> def, bool output)> Params = new();
     public List<Stmt> Body; public List<Tok> T; public int SelA, SelB, ColsA, ColsB;
+    public string Table; public HashSet<string> Events = new(StringComparer.OrdinalIgnoreCase); public bool Instead;
 }
 
 enum Flow { Normal, Break, Continue, Return }
@@ -32,6 +33,7 @@ enum Flow { Normal, Break, Continue, Return }
 class Engine
 {
     public string DbName, User; readonly string loginDb;
+    public Func<bool> Cancelled = () => false;
     SqliteConnection cn;
     readonly Translator tr;
     Frame frame = new();
@@ -64,7 +66,8 @@ class Engine
             cn.Open();
             Register();
             Exec("PRAGMA journal_mode=WAL");
-            Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT)");
+            Exec("PRAGMA foreign_keys=ON");
+            Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
@@ -79,14 +82,17 @@ class Engine
         inSchema = true;
         foreach (var f in Directory.GetFiles(Program.SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x), StringComparer.Ordinal))
         {
+            int n = 0, bad = 0;
             var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             foreach (var b in batches)
             {
                 if (b.Trim() == "") continue;
                 var o = new Output(new TdsWriter(), null);
-                try { RunBatchCore(b, new Frame(), o); }
-                catch (Exception e) { Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
+                n++;
+                try { RunBatchCore(b, new Frame(), o); if (o.HadError) bad++; }
+                catch (Exception e) { bad++; Console.Error.WriteLine($"{Path.GetFileName(f)}: {e.Message}\n{b.Trim()[..Math.Min(300, b.Trim().Length)]}"); }
             }
+            Console.WriteLine($"{DbName}: {Path.GetFileName(f)}: {n} batches, {bad} with errors");
         }
         inSchema = false;
     }
@@ -118,6 +124,10 @@ class Engine
         Exec("CREATE TEMP VIEW IF NOT EXISTS syscolumns AS SELECT * FROM \"sys_columns\"");
         Exec($"CREATE TEMP VIEW IF NOT EXISTS \"information_schema_columns\" AS {cols}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_tables\" AS SELECT 'db' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'V' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sysobjects WHERE xtype IN ('U','V')");
+        foreach (var v in new[] { "syslogins", "sysusers", "sys_syslogins", "sys_sysusers", "sys_server_principals", "sys_database_principals", "sys_sql_logins" })
+            Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"tempdb_sysobjects\" AS SELECT name, 'U' AS xtype, 'U' AS type, rowid AS id, rowid AS object_id FROM sqlite_temp_master WHERE type = 'table'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
     }
 
@@ -193,7 +203,7 @@ class Engine
             if (v.StartsWith("@__"))
                 val = v[3..].ToLowerInvariant() switch
                 {
-                    "rowcount" => rowCount, "fetch_status" => (long)fetchStatus, "trancount" => (long)tranCount, "error" => (long)(lastError?.Number ?? 0),
+                    "rowcount" => rowCount, "fetch_status" => (long)fetchStatus, "trancount" => (long)tranCount, "error" => (long)errNo,
                     "spid" => 51L, "version" => "Microsoft SQL Server (stand-in on SQLite)", "servername" => "SQLSTANDIN", "language" => "us_english", "nestlevel" => 1L,
                     _ => null
                 };
@@ -235,8 +245,10 @@ class Engine
         catch { return null; }
     }
 
+    [ThreadStatic] static SqlError funcError;
     static SqlError Map(SqliteException e, string sql)
     {
+        if (funcError != null && e.Message.Contains(funcError.Message)) { var fe = funcError; funcError = null; return fe; }
         string m = e.Message; int p = m.IndexOf("'"); m = p >= 0 && m.StartsWith("SQLite Error") ? m[(p + 1)..].TrimEnd('.', '\'') : m;
         Console.Error.WriteLine($"SQL error: {m}\n  in: {sql}");
         string Tail(string k) { int i = m.IndexOf(k); return i < 0 ? "" : m[(i + k.Length)..].Trim(); }
@@ -247,7 +259,7 @@ class Engine
         if (m.Contains("no such column:")) return new SqlError(207, $"Invalid column name '{Tail("no such column:")}'.");
         if (m.Contains("no such function:")) return new SqlError(195, $"'{Tail("no such function:")}' is not a recognized built-in function name.");
         if (m.Contains("already exists")) return new SqlError(2714, $"There is already an object named '{m.Split(' ').Skip(1).FirstOrDefault()?.Trim('"')}' in the database.");
-        if (m.Contains("syntax error")) return new SqlError(102, $"Incorrect syntax: {m}");
+        if (m.Contains("syntax error") || m.Contains("incomplete input") || m.Contains("unrecognized token")) return new SqlError(102, $"Incorrect syntax: {m}");
         return e.InnerException is SqlError se ? se : new SqlError(50000, m);
     }
 
@@ -262,7 +274,7 @@ class Engine
     {
         Program.Trace("batch: " + sql);
         try { RunBatchCore(sql, f ?? new Frame(), o); }
-        catch (Exception e) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); }
+        catch (Exception e) when (e is not CancelledException) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); }
     }
 
     void RunBatchCore(string sql, Frame f, Output o)
@@ -312,13 +324,14 @@ class Engine
                 case "sp_execute": ExecPrepared((int)Conv.ToLong(ps[0].Value), ps.Skip(1), f, o); return new();
                 case "sp_unprepare": return new();
             }
+            foreach (var p in ps) if (p.Name != "" && !p.Name.StartsWith("@")) p.Name = "@" + p.Name;
             var args = ps.Select(p => (p.Name, p.Value, p.Output)).ToList();
             var outVals = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             frame = f; output = o;
             status = CallProc(name, args.Select(a => (a.Name, a.Value, a.Output)).ToList(), outVals, o);
             return outVals.ToDictionary(k => k.Key.ToLowerInvariant(), k => k.Value);
         }
-        catch (Exception e) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
+        catch (Exception e) when (e is not CancelledException) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
     }
 
     readonly Dictionary<int, (string decl, string sql)> prepared = new();
@@ -369,17 +382,24 @@ class Engine
     }
 
     // ---- statements ----
-    int tryDepth;
+    int tryDepth, errNo; bool xactAbort;
     Flow RunStmts(List<Stmt> ss, Output o)
     {
         foreach (var s in ss)
         {
+            if (Cancelled()) throw new CancelledException();
             Flow fl;
-            try { fl = RunStmt(s, o); }
-            catch (SqlError e) when (tryDepth == 0 && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
+            try
             {
-                lastError = e; o.Error(e); fl = Flow.Normal;
+                try { fl = RunStmt(s, o); }
+                catch (ArgumentOutOfRangeException) { throw new SqlError(102, $"Incorrect syntax near '{s.T[Math.Min(s.B, s.T.Count) - 1]}'."); }
             }
+            catch (SqlError e) when (tryDepth == 0 && !xactAbort && (e.Number is 2627 or 2601 or 515 or 547 || e.Raised))
+            {
+                lastError = e; o.Error(e); fl = Flow.Normal; errNo = e.Number; continue;
+            }
+            catch (SqlError e) { errNo = e.Number; if (xactAbort && tryDepth == 0 && tranCount > 0 && !e.Raised) Rollback(); throw; }
+            if (s.Kind is not ("block" or "if" or "while" or "try")) errNo = 0;
             if (fl != Flow.Normal) return fl;
         }
         return Flow.Normal;
@@ -408,7 +428,7 @@ class Engine
             case "try":
                 tryDepth++;
                 try { var fl = RunStmts(s.Body, o); tryDepth--; return fl; }
-                catch (Exception e) { tryDepth--; lastError = e as SqlError ?? new SqlError(50000, e.Message); return RunStmt(s.Else, o); }
+                catch (Exception e) when (e is not CancelledException) { tryDepth--; lastError = e as SqlError ?? new SqlError(50000, e.Message); return RunStmt(s.Else, o); }
             case "declare": Declare(t, s.A + 1, s.B); return Flow.Normal;
             case "set": Set(t, s.A + 1, s.B); return Flow.Normal;
             case "exec": case "execute": Execute(t, s.A + 1, s.B, o); return Flow.Normal;
@@ -422,12 +442,82 @@ class Engine
             case "use": if (inSchema) return Flow.Normal; Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
-            case "grant": case "deny": case "revoke": case "goto": case "waitfor": return Flow.Normal;
-            case "backup": Backup(s); return Flow.Normal;
+            case "waitfor":
+                if (t[s.A + 1].Is("DELAY") && TimeSpan.TryParse(Conv.ToStr(Eval(t, s.A + 2, s.B)), out var delay)) Thread.Sleep(delay);
+                return Flow.Normal;
+            case "grant": case "deny": case "revoke": case "goto": return Flow.Normal;
+            case "backup": case "restore": Backup(s); return Flow.Normal;
             case "end": case "else": throw new SqlError(156, $"Incorrect syntax near the keyword '{t[s.A].V}'.");
         }
-        Sql(s, o);
+        if ((s.Kind is "enable" or "disable") || (s.Kind == "alter" && TopLevel(t, s.A, s.B, "TRIGGER") > 0 && (TopLevel(t, s.A, s.B, "ENABLE") > 0 || TopLevel(t, s.A, s.B, "DISABLE") > 0)))
+        {
+            int k = TopLevel(t, s.A, s.B, "TRIGGER");
+            bool off = TopLevel(t, s.A, s.B, "DISABLE") >= 0;
+            if (t[k + 1].Is("ALL")) Scalar("UPDATE main.__procs SET disabled = @d WHERE kind = 'TR'", ("@d", off ? 1 : 0));
+            else foreach (var (x, _) in SplitCommas(t, k + 1, s.B)) Scalar("UPDATE main.__procs SET disabled = @d WHERE name = @n", ("@d", off ? 1 : 0), ("@n", t[x].Last));
+            return Flow.Normal;
+        }
+        var trg = s.Kind is "insert" or "update" or "delete" ? Triggers(s) : null;
+        if (trg == null || trg.Count == 0) { Sql(s, o); return Flow.Normal; }
+        WithTriggers(s, o, trg);
         return Flow.Normal;
+    }
+
+    // ---- AFTER triggers: the statement's rows are caught by SQLite row triggers into inserted / deleted, then the T-SQL trigger bodies run ----
+    List<Routine> Triggers(Stmt s)
+    {
+        var t = s.T; int i = s.A + 1;
+        if (t[i].Is("INTO") || t[i].Is("FROM") || t[i].Is("TOP")) i++;
+        string x = t[i].Last;
+        string table = Scalar("SELECT name FROM sqlite_master WHERE type = 'table' AND name = @n COLLATE NOCASE", ("@n", x)) as string;
+        if (table == null)
+        {
+            int from = TopLevel(t, i + 1, s.B, "FROM");
+            for (int k = from + 1; from > 0 && k + 1 < s.B; k++)
+                if ((t[k + 1].V.Equals(x, StringComparison.OrdinalIgnoreCase) || (t[k + 1].Is("AS") && t[k + 2].V.Equals(x, StringComparison.OrdinalIgnoreCase))) && t[k].K is K.Name or K.Word or K.QId) { table = t[k].Last; break; }
+        }
+        if (table == null) return null;
+        string ev = s.Kind.ToUpperInvariant();
+        var names = new List<string>();
+        using (var c = cn.CreateCommand())
+        {
+            c.CommandText = "SELECT name FROM main.__procs WHERE kind = 'TR' AND disabled = 0";
+            using var r = c.ExecuteReader(); while (r.Read()) names.Add(r.GetString(0));
+        }
+        var list = names.Select(GetRoutine).Where(r => r != null && !r.Instead && r.Table.Equals(table, StringComparison.OrdinalIgnoreCase) && r.Events.Contains(ev)).ToList();
+        if (list.Count > 0) trgTable = table;
+        return list;
+    }
+    string trgTable; HashSet<string> updatedCols;
+
+    void WithTriggers(Stmt s, Output o, List<Routine> trg)
+    {
+        string tq = Translator.Quote(trgTable);
+        var cols = new List<string>();
+        using (var c = cn.CreateCommand()) { c.CommandText = $"SELECT name FROM pragma_table_info(@t)"; c.Parameters.AddWithValue("@t", trgTable); using var r = c.ExecuteReader(); while (r.Read()) cols.Add(Translator.Quote(r.GetString(0))); }
+        string ev = s.Kind.ToUpperInvariant();
+        var keepUpd = updatedCols;
+        updatedCols = ev == "UPDATE" ? SplitCommas(s.T, TopLevel(s.T, s.A, s.B, "SET") + 1, TopLevel(s.T, s.A, s.B, "FROM") is int f && f > 0 ? f : TopLevel(s.T, s.A, s.B, "WHERE") is int w && w > 0 ? w : s.B).Select(p => s.T[p.a].Last).ToHashSet(StringComparer.OrdinalIgnoreCase) : null;
+        bool own = tranCount == 0;
+        if (own) Begin();
+        foreach (var n in new[] { "inserted", "deleted" }) { Exec($"DROP TABLE IF EXISTS temp.{n}"); Exec($"CREATE TEMP TABLE {n} AS SELECT * FROM {tq} WHERE 0"); }
+        string Row(string w) => string.Join(", ", cols.Select(c => w + "." + c));
+        if (ev != "DELETE") Exec($"CREATE TEMP TRIGGER __ti AFTER {ev} ON main.{tq} BEGIN INSERT INTO inserted VALUES ({Row("NEW")}); END");
+        if (ev != "INSERT") Exec($"CREATE TEMP TRIGGER __td AFTER {ev} ON main.{tq} BEGIN INSERT INTO deleted VALUES ({Row("OLD")}); END");
+        try { Sql(s, o); }
+        finally { Exec("DROP TRIGGER IF EXISTS temp.__ti"); Exec("DROP TRIGGER IF EXISTS temp.__td"); }
+        try
+        {
+            foreach (var r in trg)
+            {
+                var keep = frame; frame = new Frame { Proc = r.Name }; long rc = rowCount;
+                try { RunStmts(r.Body, o); } finally { frame = keep; rowCount = rc; }
+                if (tranCount == 0) throw new SqlError(3609, "The transaction ended in the trigger. The batch has been aborted.");
+            }
+        }
+        catch { if (own && tranCount > 0) Rollback(); throw; }
+        finally { updatedCols = keepUpd; foreach (var n in new[] { "inserted", "deleted" }) Exec($"DROP TABLE IF EXISTS temp.{n}"); }
+        if (own && tranCount > 0) Commit();
     }
 
     bool Cond(Stmt s)
@@ -494,6 +584,7 @@ class Engine
             }
             if (i < y && t[i].Is("TABLE"))
             {
+                if (frame.TableVars.ContainsKey(v)) continue;
                 string name = v + "_" + (++tempSeq);
                 frame.TableVars[v] = name;
                 Exec($"CREATE TEMP TABLE {Translator.Quote(name)} {TableBody(t, i + 1, y, out _)}");
@@ -501,7 +592,7 @@ class Engine
             }
             int te = TypeEnd(t, i, y);
             frame.Types[v] = TypeStr(t, i, te);
-            frame.Vars[v] = null;
+            if (!frame.Vars.ContainsKey(v)) frame.Vars[v] = null;
             if (te < y && t[te].IsOp("=")) Assign(v, Eval(t, te + 1, y));
         }
     }
@@ -511,6 +602,7 @@ class Engine
         if (t[a].K != K.Var)
         {
             if (t[a].Is("NOCOUNT")) noCount = t[a + 1].Is("ON");
+            if (t[a].Is("XACT_ABORT")) xactAbort = t[a + 1].Is("ON");
             return;
         }
         string v = t[a].V; string op = t[a + 1].V;
@@ -566,14 +658,41 @@ class Engine
         else frame.Cursors.Remove(n);
     }
 
+    // BACKUP DATABASE x TO DISK = 'f' copies the database file; RESTORE DATABASE x FROM DISK = 'f' puts a copy back.
     void Backup(Stmt s)
     {
         var t = s.T;
+        string db = Translator.NameText(t[s.A + 2]);
         int i = s.A; while (i < s.B && t[i].K != K.Str) i++;
         if (i >= s.B) return;
         string path = t[i].V.Replace('\\', '/');
+        if (t[s.A].Is("RESTORE"))
+        {
+            if (db.Equals(DbName, StringComparison.OrdinalIgnoreCase)) throw new SqlError(3101, "Exclusive access could not be obtained because the database is in use.");
+            if (!File.Exists(path)) throw new SqlError(3201, $"Cannot open backup device '{path}'.");
+            File.Copy(path, FileOf(db), true); return;
+        }
         if (File.Exists(path)) File.Delete(path);
-        Scalar("VACUUM INTO @p", ("@p", path));
+        var schema = AttachDb(db) is string n ? Translator.Quote(n) + " " : "";
+        Scalar($"VACUUM {schema}INTO @p", ("@p", path));
+    }
+
+    // sp_detach_db sets a database file aside; sp_attach_db brings it back (or makes the database new).
+    void AttachDetach(bool attach, string db)
+    {
+        string f = FileOf(db), aside = f + ".detached";
+        if (!attach) { if (attached.Remove(db)) Exec($"DETACH DATABASE {Translator.Quote(db)}"); if (File.Exists(f)) File.Move(f, aside, true); return; }
+        if (File.Exists(f)) throw new SqlError(1801, $"Database '{db}' already exists. Choose a different database name.");
+        if (File.Exists(aside)) File.Move(aside, f); else new Engine(db, User).Close();
+    }
+
+    public void Databases()
+    {
+        Exec("CREATE TEMP TABLE IF NOT EXISTS \"sys_databases\" (name TEXT COLLATE TSQL, database_id int)");
+        Exec("DELETE FROM temp.\"sys_databases\"");
+        int id = 1;
+        foreach (var f in Directory.GetFiles(Program.DataDir, "*.db").OrderBy(x => x))
+            Scalar("INSERT INTO temp.\"sys_databases\" VALUES (@n, @i)", ("@n", Path.GetFileNameWithoutExtension(f)), ("@i", id++));
     }
 
     // ---- EXEC ----
@@ -586,7 +705,8 @@ class Engine
             var sql = Conv.ToStr(Eval(t, a, b));
             RunDynamic(sql, o); return;
         }
-        string name = t[a].Last;
+        string name = t[a].K == K.Var ? Conv.ToStr(Eval(t, a, a + 1)) : t[a].Last;
+        if (t[a].K == K.Var) name = StripName(name);
         var args = new List<(string name, object value, bool output)>();
         var outVars = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
         int pos = 0;
@@ -611,7 +731,8 @@ class Engine
             foreach (var kv in outVars) if (f.Vars.TryGetValue(kv.Key, out var ov)) Assign(kv.Value, ov);
             return;
         }
-        if (name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase) || name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase) || name.StartsWith("sp_addextendedproperty", StringComparison.OrdinalIgnoreCase)) return;
+        if (name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase) || name.Equals("sp_detach_db", StringComparison.OrdinalIgnoreCase)) { AttachDetach(name.Equals("sp_attach_db", StringComparison.OrdinalIgnoreCase), Conv.ToStr(args[0].value)); return; }
+        if (name.ToLowerInvariant() is "sp_addextendedproperty" or "sp_adduser" or "sp_dropuser" or "sp_addsrvrolemember" or "sp_addrolemember" or "sp_addlogin" or "sp_droplogin" or "sp_password" or "sp_grantdbaccess" or "sp_revokedbaccess" or "sp_change_users_login" or "sp_defaultdb" or "sp_droprolemember") return;
         var outs = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
         int st = CallProc(name, args, outs, o);
         for (int i = 0; i < args.Count; i++)
@@ -698,6 +819,14 @@ class Engine
         while (t[i].Is("CREATE") || t[i].Is("ALTER") || t[i].Is("OR")) i++;
         string what = t[i++].V.ToUpperInvariant();
         r.Name = t[i++].Last;
+        if (what == "TRIGGER")
+        {
+            r.Kind = "TR"; r.Table = t[i + 1].Last; i += 2;
+            if (t[i].Is("INSTEAD")) { r.Instead = true; i += 2; } else i++;
+            while (!t[i].Is("AS")) { if (t[i].K == K.Word) r.Events.Add(t[i].V); i++; }
+            r.Body = new Parser(t) { P = i + 1 }.Block(false);
+            return r;
+        }
         if (what is "PROC" or "PROCEDURE")
         {
             int e = i; int d = 0;
@@ -765,9 +894,8 @@ class Engine
             Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
             return;
         }
-        if (what == "TRIGGER") return;
         var body = string.Join(" ", t.Skip(s.A).Take(s.B - s.A).Select(x => x.ToString()));
-        var kind = what.StartsWith("PROC") ? "P" : ParseRoutine(Lexer.Lex(body)).Kind;
+        var kind = what.StartsWith("PROC") ? "P" : what == "TRIGGER" ? "TR" : ParseRoutine(Lexer.Lex(body)).Kind;
         if (!alter && RoutineKind(name) != null) throw new SqlError(2714, $"There is already an object named '{name}' in the database.");
         Scalar("INSERT OR REPLACE INTO main.__procs (name, kind, body) VALUES (@n, @k, @b)", ("@n", name), ("@k", kind), ("@b", body));
     }
@@ -834,6 +962,25 @@ class Engine
         }
         return "(" + string.Join(", ", outCols) + ")";
     }
+    // Date columns keep one text form (as SQL Server converts on the way in), so they compare and sort as dates.
+    void DateTriggers(string table, bool temp)
+    {
+        var cols = new List<(string n, string ty)>();
+        using (var c = cn.CreateCommand())
+        {
+            c.CommandText = $"SELECT name, type FROM pragma_table_info(@t{(temp ? ", 'temp'" : "")})"; c.Parameters.AddWithValue("@t", table);
+            using var r = c.ExecuteReader(); while (r.Read()) cols.Add((r.GetString(0), r.GetString(1)));
+        }
+        foreach (var (n, ty) in cols)
+        {
+            var bn = Conv.ParseType(ty).name;
+            if (bn is not ("datetime" or "smalldatetime" or "date" or "datetime2")) continue;
+            string tq = Translator.Quote(table), cq = Translator.Quote(n), conv = $"tsql_convert('{bn}', NEW.{cq})";
+            foreach (var ev in new[] { "INSERT", $"UPDATE OF {cq}" })
+                Exec($"CREATE {(temp ? "TEMP " : "")}TRIGGER IF NOT EXISTS {Translator.Quote("__dt_" + table + "_" + n + "_" + ev[0])} AFTER {ev} ON {tq} FOR EACH ROW WHEN NEW.{cq} IS NOT NULL AND NEW.{cq} IS NOT {conv} BEGIN UPDATE {tq} SET {cq} = {conv} WHERE rowid = NEW.rowid; END");
+        }
+    }
+
     static int Close(List<Tok> t, int open) { int d = 0, j = open; do { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")")) d--; j++; } while (d > 0 && j < t.Count); return j; }
 
     // ---- plain statements: DDL and queries ----
@@ -841,11 +988,13 @@ class Engine
     {
         var t = s.T; int a = s.A, b = s.B;
         var first = t[a];
+        if ((first.Is("CREATE") || first.Is("ALTER") || first.Is("DROP")) && (t[a + 1].Is("LOGIN") || t[a + 1].Is("USER") || t[a + 1].Is("ROLE") || t[a + 1].Is("SCHEMA"))) return;
         if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
         {
             var name = Translator.NameText(t[a + 2]); var nm = t[a + 2].Last;
             bool temp = nm.StartsWith("#");
             Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b, out _)}");
+            DateTriggers(nm, temp);
             if (temp && frame.Proc != "") frame.Temps.Add(nm);
             return;
         }
@@ -894,6 +1043,7 @@ class Engine
                 {
                     var body = TableBody(t, x, y, out _);
                     Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
+                    DateTriggers(t[a + 2].Last, false);
                 }
             }
             else if (t[k].Is("ADD") && TopLevel(t, k, b, "DEFAULT") is int df && df > 0 && TopLevel(t, df, b, "FOR") is int fo && fo > 0)
@@ -955,6 +1105,8 @@ class Engine
         if (r.Names.Count > 0)
         {
             rowCount = r.Rows.Count;
+            if (!q.Star) foreach (var (i, ty) in q.Hints) if (i < r.Decls.Count && r.Decls[i] == null) r.Decls[i] = ty;
+            if (!q.Star) foreach (var (i, ty) in q.Weak) if (i < r.Decls.Count && r.Decls[i] == null && r.Rows.All(x => x[i] == null)) r.Decls[i] = ty;
             o.Result(Conv.Columns(r.Names, r.Decls, r.Rows), r.Rows, !noCount);
         }
         else
@@ -1054,9 +1206,19 @@ class Engine
     void Register()
     {
         cn.CreateCollation("TSQL", (x, y) => string.Compare(x.TrimEnd(' '), y.TrimEnd(' '), StringComparison.OrdinalIgnoreCase));
-        void F(string name, Func<object[], object> f, bool det = true) => cn.CreateFunction(name, (object[] a) => f(a.Select(v => v is DBNull ? null : v).ToArray()), det);
+        void F(string name, Func<object[], object> f, bool det = true) => cn.CreateFunction(name, (object[] a) =>
+        {
+            try { return f(a.Select(v => v is DBNull ? null : v).ToArray()); }
+            catch (SqlError e) { funcError = e; throw; }
+        }, det);
         object S(object v, Func<string, object> f) => v == null ? null : f(Conv.ToStr(v));
         F("tsql_add", a => Conv.Add(a[0], a[1]));
+        F("tsql_div", a =>
+        {
+            if (a[0] == null || a[1] == null) return null;
+            if (Conv.ToDouble(a[1]) == 0) throw new SqlError(8134, "Divide by zero error encountered.");
+            return a[0] is long x && a[1] is long y ? (object)(x / y) : Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
+        });
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
         F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
         F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
@@ -1086,11 +1248,11 @@ class Engine
             bool trunc = a.Length > 2 && a[2] != null && Conv.ToLong(a[2]) != 0;
             double p = Math.Pow(10, n);
             double r = trunc ? Math.Truncate(x * p) / p : Math.Round(x * p, MidpointRounding.AwayFromZero) / p;
-            return a[0] is long ? (long)r : r;
+            return a[0] is long ? (object)(long)r : r;
         });
         F("tsql_ceiling", a => a[0] == null ? null : (long)Math.Ceiling(Conv.ToDouble(a[0])));
         F("tsql_floor", a => a[0] == null ? null : (long)Math.Floor(Conv.ToDouble(a[0])));
-        F("tsql_power", a => a[0] == null ? null : Math.Pow(Conv.ToDouble(a[0]), Conv.ToDouble(a[1])) is var p && a[0] is long && p == Math.Floor(p) ? (long)p : p);
+        F("tsql_power", a => a[0] == null ? null : Math.Pow(Conv.ToDouble(a[0]), Conv.ToDouble(a[1])) is var p && a[0] is long && p == Math.Floor(p) ? (object)(long)p : p);
         F("tsql_sqrt", a => a[0] == null ? null : Math.Sqrt(Conv.ToDouble(a[0])));
         F("tsql_square", a => a[0] == null ? null : Conv.ToDouble(a[0]) * Conv.ToDouble(a[0]));
         F("tsql_sign", a => a[0] == null ? null : (long)Math.Sign(Conv.ToDouble(a[0])));
@@ -1112,6 +1274,7 @@ class Engine
         F("tsql_object_id", a => S(a[0], s => ObjectId(s)), false);
         F("tsql_ident_current", a => S(a[0], s => Scalar("SELECT seq FROM sqlite_sequence WHERE name = @n", ("@n", s.Split('.')[^1].Trim('[', ']')))), false);
         F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar($"SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);
+        F("tsql_updated", a => updatedCols == null || updatedCols.Contains(Conv.ToStr(a[0]) ?? "") ? 1L : 0L, false);
         F("tsql_udf", a => CallFunction((string)a[0], a.Skip(1).ToArray()), false);
         F("tsql_dateadd", a => a[2] == null || a[1] == null ? null : Conv.DateStr(DateAdd((string)a[0], Conv.ToDouble(a[1]), Conv.ToDate(a[2]))));
         F("tsql_datediff", a => a[1] == null || a[2] == null ? null : DateDiff((string)a[0], Conv.ToDate(a[1]), Conv.ToDate(a[2])));
@@ -1169,7 +1332,7 @@ class Parser
     static readonly HashSet<string> Starters = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","INSERT","UPDATE","DELETE","DECLARE","SET","IF","ELSE","WHILE","BEGIN","END","RETURN","EXEC","EXECUTE","CREATE","DROP","ALTER","PRINT",
         "TRUNCATE","WITH","USE","BREAK","CONTINUE","GOTO","RAISERROR","THROW","COMMIT","ROLLBACK","SAVE","MERGE","OPEN","FETCH","CLOSE","DEALLOCATE",
-        "GRANT","DENY","REVOKE","BACKUP","RESTORE","WAITFOR" };
+        "GRANT","DENY","REVOKE","BACKUP","RESTORE","WAITFOR","ENABLE","DISABLE" };
 
     public List<Stmt> Block(bool batch)
     {
@@ -1239,7 +1402,7 @@ class Parser
             case "BREAK": case "CONTINUE": s.Kind = k.ToLowerInvariant(); s.B = ++P; return s;
             case "RETURN":
                 s.Kind = "return";
-                s.B = P + 1 < t.Count && !(t[P + 1].K == K.Word && Starters.Contains(t[P + 1].V) && !t[P + 1].Is("SELECT")) && !t[P + 1].IsOp(";") ? End(P, "RETURN") : P + 1;
+                s.B = P + 1 < t.Count && !(t[P + 1].K == K.Word && Starters.Contains(t[P + 1].V)) && !t[P + 1].IsOp(";") ? End(P, "RETURN") : P + 1;
                 P = s.B; return s;
         }
         s.Kind = k.ToLowerInvariant();
@@ -1289,6 +1452,8 @@ class Parser
             else if (v == "IF" && (prev.Is("TABLE") || prev.Is("VIEW") || prev.Is("PROCEDURE") || prev.Is("PROC") || prev.Is("FUNCTION") || prev.Is("INDEX"))) continue;
             else if (first is "GRANT" or "DENY" or "REVOKE" && (prev.Is("GRANT") || prev.Is("DENY") || prev.Is("REVOKE") || prev.IsOp(","))) continue;
             else if (v == "SET" && first == "MERGE") continue;
+            else if ((v == "ENABLE" || v == "DISABLE") && first == "ALTER") continue;
+            else if (v == "WITH" && (first == "CREATE" || first == "ALTER")) continue;
             else if ((v == "UPDATE" || v == "DELETE" || v == "INSERT") && first == "MERGE") continue;
             return j;
         }
