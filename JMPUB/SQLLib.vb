@@ -37,10 +37,11 @@ Public Module SQLLib
                             Optional ByRef [ReadOnly] As Boolean = True, Optional ByRef ErrLevel As Short = 0, Optional ByRef TimeOut As Integer = 200,
                             Optional ByRef UseSecondCnn As Boolean = False, Optional ByVal islocal As Boolean = False, Optional ByVal ExeTimeout As Integer = 3600,
                             Optional ByVal useCache As Boolean = False, Optional ByVal Async As Boolean = False, Optional ByVal strSQLstr As String = "",
-                            Optional ByVal sqlCt As IDbTransaction = Nothing, Optional ByVal ConnTimeOut As Integer = 0) As DataTable
+                            Optional ByVal sqlCt As IDbTransaction = Nothing, Optional ByVal ConnTimeOut As Integer = 0, Optional ByVal rxCache As Boolean = False) As DataTable
         Dim Sql As String = If(SqlStr <> "", SqlStr, strSQLstr)
         Dim Trans As IDbTransaction = If(Owntrans, sqlCt)
         If Trim(strOrderby) <> "" Then Sql &= " ORDER BY " & strOrderby
+        useCache = useCache Or rxCache
         SqlError = 0 : SqlErrorDesc = ""
         If useCache AndAlso JMCacheDSPSource.Tables.Contains(Sql) Then Return JMCacheDSPSource.Tables(Sql).Copy
         Dim Dt As New DataTable

@@ -2,7 +2,7 @@
 Imports System.Globalization
 
 Public Module Tools
-    Public Function NullCheck(ByVal Value As Object, ByVal DefaultValue As Object) As Object
+    Public Function NullCheck(ByVal Value As Object, Optional ByVal DefaultValue As Object = "") As Object
         If IsNothing(Value) OrElse IsDBNull(Value) Then Return DefaultValue
         Return Value
     End Function

@@ -11,7 +11,7 @@ Public Module UserAccess
 
     ' Rights of the user in the system on the operation; 0 for user or system means the logged-in one (so does a
     ' missing system: AccessRight(user, op)). A developer may do all.
-    Public Function AccessRight(ByVal UserCode As Integer, ByVal SysCode As Integer, Optional ByVal OpCode As Integer = Integer.MinValue) As typAccess
+    Public Function AccessRight(Optional ByVal UserCode As Integer = 0, Optional ByVal SysCode As Integer = 0, Optional ByVal OpCode As Integer = Integer.MinValue) As typAccess
         If OpCode = Integer.MinValue Then OpCode = SysCode : SysCode = 0
         Dim A As New typAccess With {.OpCode = OpCode}
         If UserCode = 0 Then UserCode = Val(MyUserCode)

@@ -1,17 +1,17 @@
 ' Utility: SQL helpers for the C# parts (over Pub1.MyCn unless a connection is given) and the grid export to Excel.
 Imports System.Data.SqlClient
 
-Public Module Utility
-    Public UserAccessMode As Integer
-    Public UserExistsInUsersFactSave As Integer
+Public NotInheritable Class Utility
+    Public Shared UserAccessMode As Integer
+    Public Shared UserExistsInUsersFactSave As Integer
 
-    Public ReadOnly Property cnn As SqlConnection
+    Public Shared ReadOnly Property cnn As SqlConnection
         Get
             Return MyCn
         End Get
     End Property
 
-    Private Function Command(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal Prms() As SqlParameter, Optional ByVal Trans As SqlTransaction = Nothing) As SqlCommand
+    Private Shared Function Command(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal Prms() As SqlParameter, Optional ByVal Trans As SqlTransaction = Nothing) As SqlCommand
         If Cn.State <> ConnectionState.Open Then Cn.Open()
         Dim Cmd As New SqlCommand(Text, Cn, Trans) With {.CommandType = Type, .CommandTimeout = 3600}
         If Prms IsNot Nothing Then
@@ -23,7 +23,7 @@ Public Module Utility
     End Function
 
     ' The rows of the SQL.
-    Public Function DataAdapter(ByVal Sql As String) As DataTable
+    Public Shared Function DataAdapter(ByVal Sql As String) As DataTable
         Dim Dt As New DataTable
         Using Cmd As SqlCommand = Command(MyCn, CommandType.Text, Sql, Nothing)
             Call New SqlDataAdapter(Cmd).Fill(Dt)
@@ -32,7 +32,7 @@ Public Module Utility
         Return Dt
     End Function
 
-    Public Function ExecuteDataset(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As DataSet
+    Public Shared Function ExecuteDataset(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As DataSet
         Dim Ds As New DataSet
         Using Cmd As SqlCommand = Command(Cn, Type, Text, Prms)
             Call New SqlDataAdapter(Cmd).Fill(Ds)
@@ -41,27 +41,27 @@ Public Module Utility
         Return Ds
     End Function
 
-    Public Function ExecuteNonQuery(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As Integer
+    Public Shared Function ExecuteNonQuery(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As Integer
         Using Cmd As SqlCommand = Command(Cn, Type, Text, Prms)
             ExecuteNonQuery = Cmd.ExecuteNonQuery()
             Cmd.Parameters.Clear()
         End Using
     End Function
 
-    Public Function ExecuteNonQuery(ByVal ConnectionString As String, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As Integer
+    Public Shared Function ExecuteNonQuery(ByVal ConnectionString As String, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As Integer
         Using Cn As New SqlConnection(ConnectionString)
             Return ExecuteNonQuery(Cn, Type, Text, Prms)
         End Using
     End Function
 
-    Public Function ExecuteNonQueryWithTrans(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal Trans As SqlTransaction, ByVal ParamArray Prms() As SqlParameter) As Integer
+    Public Shared Function ExecuteNonQueryWithTrans(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal Trans As SqlTransaction, ByVal ParamArray Prms() As SqlParameter) As Integer
         Using Cmd As SqlCommand = Command(Cn, Type, Text, Prms, Trans)
             ExecuteNonQueryWithTrans = Cmd.ExecuteNonQuery()
             Cmd.Parameters.Clear()
         End Using
     End Function
 
-    Public Function ExecuteScalar(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As Object
+    Public Shared Function ExecuteScalar(ByVal Cn As SqlConnection, ByVal Type As CommandType, ByVal Text As String, ByVal ParamArray Prms() As SqlParameter) As Object
         Using Cmd As SqlCommand = Command(Cn, Type, Text, Prms)
             ExecuteScalar = Cmd.ExecuteScalar()
             Cmd.Parameters.Clear()
@@ -69,7 +69,7 @@ Public Module Utility
     End Function
 
     ' Runs a command on MyCn; False (after telling the user) when it fails.
-    Public Function ExecutCommand(ByVal Sql As String) As Boolean
+    Public Shared Function ExecutCommand(ByVal Sql As String) As Boolean
         Try
             ExecuteNonQuery(MyCn, CommandType.Text, Sql)
             Return True
@@ -80,26 +80,26 @@ Public Module Utility
     End Function
 
     ' The first value of the SQL's result as text ("" when there is none).
-    Public Function ReturnStrFromSql(ByVal Sql As String) As String
+    Public Shared Function ReturnStrFromSql(ByVal Sql As String) As String
         Dim V As Object = ExecuteScalar(MyCn, CommandType.Text, Sql)
         Return If(V Is Nothing OrElse IsDBNull(V), "", V.ToString)
     End Function
 
     ' The server's date as Persian text "yyyy/mm/dd".
-    Public Function GetDateNow() As String
+    Public Shared Function GetDateNow() As String
         Return SQLLib.SSDate()
     End Function
 
-    Public Function NullCheck(ByVal Value As Object, ByVal DefaultValue As Object) As Object
+    Public Shared Function NullCheck(ByVal Value As Object, ByVal DefaultValue As Object) As Object
         Return Tools.NullCheck(Value, DefaultValue)
     End Function
 
-    Public Function Seprator(ByVal Value As Decimal) As String
+    Public Shared Function Seprator(ByVal Value As Decimal) As String
         Return Value.ToString("#,##0", Globalization.CultureInfo.InvariantCulture)
     End Function
 
     ' Writes the rows the grid is bound to (DataTable, DataView or DataSet) as an Excel sheet and opens it.
-    Public Sub showExcel(ByVal Grid As Object, ByVal SelectedOnly As Boolean)
+    Public Shared Sub showExcel(ByVal Grid As Object, ByVal SelectedOnly As Boolean)
         Dim Src As Object = Grid.DataSource
         Dim Dt As DataTable = If(TypeOf Src Is DataView, CType(Src, DataView).ToTable, If(TypeOf Src Is DataSet, CType(Src, DataSet).Tables(0), TryCast(Src, DataTable)))
         If Dt Is Nothing Then Exit Sub
@@ -122,4 +122,4 @@ Public Module Utility
         IO.File.WriteAllText(File, X.ToString, Text.Encoding.UTF8)
         Process.Start(File)
     End Sub
-End Module
+End Class
