@@ -15,10 +15,12 @@ Public Module SQLLib
     End Sub
 
     Private Function NewCommand(ByVal Sql As String, ByVal Second As Boolean, ByVal Trans As IDbTransaction, ByVal TimeOut As Integer) As IDbCommand
-        OpenCn(Second)
+        ' A live transaction brings its own connection (the caller's, or MyCn/MyCn2).
+        If Trans IsNot Nothing AndAlso (Trans.Connection Is Nothing OrElse TypeOf Trans.Connection Is OdbcConnection <> Second) Then Trans = Nothing
+        If Trans Is Nothing Then OpenCn(Second)
         Dim Cmd As IDbCommand
         If Second Then Cmd = New OdbcCommand(Sql, MyCn2) Else Cmd = New SqlCommand(Sql, MyCn)
-        If Trans IsNot Nothing AndAlso Trans.Connection Is Cmd.Connection Then Cmd.Transaction = Trans
+        If Trans IsNot Nothing Then Cmd.Connection = Trans.Connection : Cmd.Transaction = Trans
         Cmd.CommandTimeout = If(TimeOut > 0, TimeOut, 0)
         Return Cmd
     End Function
