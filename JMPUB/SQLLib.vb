@@ -16,7 +16,7 @@ Public Module SQLLib
 
     Private Function NewCommand(ByVal Sql As String, ByVal Second As Boolean, ByVal Trans As IDbTransaction, ByVal TimeOut As Integer) As IDbCommand
         ' A live transaction brings its own connection (the caller's, or MyCn/MyCn2).
-        If Trans IsNot Nothing AndAlso (Trans.Connection Is Nothing OrElse TypeOf Trans.Connection Is OdbcConnection <> Second) Then Trans = Nothing
+        If Trans IsNot Nothing AndAlso (Trans.Connection Is Nothing OrElse (TypeOf Trans.Connection Is OdbcConnection) <> Second) Then Trans = Nothing
         If Trans Is Nothing Then OpenCn(Second)
         Dim Cmd As IDbCommand
         If Second Then Cmd = New OdbcCommand(Sql, MyCn2) Else Cmd = New SqlCommand(Sql, MyCn)
