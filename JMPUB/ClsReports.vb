@@ -1,7 +1,7 @@
 ' ClsReports: the report generator's engine over its field grid (C1 classic flex grid, late bound) and the report's
-' fields (Z_vwReportField rows). Grid columns: 0 checked, 1 persian name, 2 field name, 3 operator, 4 value, 5 second
-' value, 6 order type, 7 order number, 9 field id, 10 type, 11 second value text, 12 operator id, 13 parameter value,
-' 14 condition text, 17 search code. Operators: Z_ReportOperator (operatorID, operatorDesc, typeID, operatorSign).
+' fields (Z_vwReportField rows). Grid columns: 0 checked, 1 persian name, 3 operator, 4 value, 5 second value, 6 order
+' type, 7 order number, 9 field id, 10 type, 11 second value text, 12 operator id, 13 parameter value, 14 condition text,
+' 17 search code. Operators: Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount).
 Public Class ClsReports
     Public rsReport As DataTable
     Public rsOperator As New DataTable
@@ -54,8 +54,7 @@ Public Class ClsReports
         For Each R As DataRow In Rs.Rows
             If Row >= Grid.Rows Then Grid.Rows = Row + 1
             Grid.TextMatrix(Row, 1) = Txt(R, "persianName")
-            Grid.TextMatrix(Row, 2) = Txt(R, "fieldName")
-            Grid.TextMatrix(Row, 6) = Txt(R, "orderType")
+            Grid.TextMatrix(Row, 6) = If(Txt(R, "orderTypeDesc") <> "", Txt(R, "orderTypeDesc"), If(Val(Txt(R, "orderType")) = 0, "", Txt(R, "orderType")))
             Grid.TextMatrix(Row, 7) = If(Val(Txt(R, "orderNo")) > 0, Txt(R, "orderNo"), "")
             Grid.TextMatrix(Row, 9) = Txt(R, "id")
             Grid.TextMatrix(Row, 10) = Txt(R, "typeId")
@@ -70,7 +69,7 @@ Public Class ClsReports
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, Row)
             If F Is Nothing OrElse Val(Txt(F, "defaultOperatorId")) = 0 Then Continue For
-            Dim O() As DataRow = Ops.Select("operatorID = " & Val(Txt(F, "defaultOperatorId")))
+            Dim O() As DataRow = Ops.Select("operatorID = " & Val(Txt(F, "defaultOperatorId")) & " And typeID = " & Val(Txt(F, "typeId")))
             If O.Length = 0 Then Continue For
             Grid.TextMatrix(Row, 12) = Txt(O(0), "operatorID")
             Grid.TextMatrix(Row, 3) = Txt(O(0), "operatorDesc")
@@ -99,7 +98,7 @@ Public Class ClsReports
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, Row)
             If F Is Nothing Then Continue For
-            If Cell(Grid, Row, 4) = "" Then
+            If Cell(Grid, Row, 4) = "" Or (Cell(Grid, Row, 4) = Txt(F, "defaultValue") And Not IsChecked(Grid, Row)) Then
                 Dim V As String = DefaultOf(F)
                 If V = "" Then Continue For
                 Grid.TextMatrix(Row, 4) = If(IsDate(Val(Txt(F, "typeId"))) AndAlso DateConvert.DtoN(V) < 0, DateConvert.NtoD(V), V)
@@ -160,9 +159,9 @@ Public Class ClsReports
     ' After the operator of the current row changed: rsOperator holds it, and the second value is open only for BETWEEN.
     Public Sub operatorsCombo_Change(ByVal Grid As Object)
         Dim Op As Integer = Val(Cell(Grid, Grid.Row, 12))
-        rsOperator = Operators("operatorID = " & Op)
+        rsOperator = Operators("operatorID = " & Op & " And typeID = " & Val(Cell(Grid, Grid.Row, 10)))
         operatorIsSelected = rsOperator.Rows.Count > 0
-        collock(5) = Not (operatorIsSelected AndAlso UCase(Txt(rsOperator.Rows(0), "operatorSign")) = "BETWEEN")
+        collock(5) = Not (operatorIsSelected AndAlso Val(Txt(rsOperator.Rows(0), "valueCount")) > 1)
         If operatorIsSelected Then Grid.TextMatrix(Grid.Row, 3) = Txt(rsOperator.Rows(0), "operatorDesc")
     End Sub
 
@@ -229,7 +228,7 @@ Public Class ClsReports
                         If IsNumber(TypeId) AndAlso IsNumeric(V) Then Return CStr(Val(V))
                         Return "N'" & Replace(V, "'", "''") & "'"
                     End Function
-        Dim O() As DataRow = Operators().Select("operatorID = " & Val(Cell(Grid, Row, 12)))
+        Dim O() As DataRow = Operators().Select("operatorID = " & Val(Cell(Grid, Row, 12)) & " And typeID = " & TypeId)
         Dim Sign As String = If(O.Length > 0, Txt(O(0), "operatorSign"), "=")
         If Sign = "" Then Sign = "="
         Dim Name As String = Txt(F, "fieldName")
@@ -252,7 +251,7 @@ Public Class ClsReports
             If Not Cols.Contains(Txt(F, "fieldName")) Then Cols.Add(Txt(F, "fieldName")) : Names.Add(Txt(F, "persianName"))
             Dim C As String = Condition(Grid, Rs, Row)
             If C <> "" Then Conds.Add("(" & C & ")")
-            If Val(Cell(Grid, Row, 7)) > 0 And Not Orders.ContainsKey(Val(Cell(Grid, Row, 7))) Then Orders.Add(Val(Cell(Grid, Row, 7)), Txt(F, "fieldName") & If(UCase(Cell(Grid, Row, 6)).StartsWith("DESC") Or Cell(Grid, Row, 6) = "نزولي", " DESC", ""))
+            If Val(Cell(Grid, Row, 7)) > 0 And Not Orders.ContainsKey(Val(Cell(Grid, Row, 7))) Then Orders.Add(Val(Cell(Grid, Row, 7)), Txt(F, "fieldName") & If(Cell(Grid, Row, 6) = "2" Or UCase(Cell(Grid, Row, 6)).StartsWith("DESC") Or Cell(Grid, Row, 6).StartsWith("نزول"), " DESC", ""))
         Next
         columnName = If(ForView, Names.ToArray, Nothing)
         Dim Sql As String = "SELECT " & If(Check1 IsNot Nothing AndAlso Check1.Checked AndAlso Val(txtRecordNumber.Text) > 0, "TOP " & CInt(Val(txtRecordNumber.Text)) & " ", "") &
