@@ -37,8 +37,9 @@ Public Class ClsReports
         If R Is Nothing OrElse Not R.Table.Columns.Contains(Col) Then Return ""
         Return Trim(Tools.NullCheck(R(Col), "").ToString)
     End Function
-    Private Shared Function Operators(Optional ByVal Where As String = "") As DataTable
-        Return SQLLib.UseX("Z_ReportOperator", Where, Nothing, "operatorID", 1)
+    ' The operators of a type (all types when 0), or the one operator OpId of it.
+    Private Shared Function Operators(Optional ByVal TypeId As Integer = 0, Optional ByVal OpId As Integer = 0) As DataTable
+        Return SQLLib.SelectPrm("Select * From Z_ReportOperator Where (@p0 = 0 Or typeID = @p0) And (@p1 = 0 Or operatorID = @p1) Order By operatorID", TypeId, OpId)
     End Function
     Private Shared Function IsDate(ByVal TypeId As Integer) As Boolean
         Return TypeId = 4 Or TypeId = 5
@@ -127,7 +128,7 @@ Public Class ClsReports
         For R As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, R)
             If F Is Nothing OrElse R = Row OrElse InStr(Txt(F, "defaultValue"), Key, CompareMethod.Text) = 0 Then Continue For
-            Dim Dt As DataTable = SQLLib.SelectX("Select " & Replace(Txt(F, "defaultValue"), Key, "'" & Replace(Value, "'", "''") & "'", , , CompareMethod.Text), ErrLevel:=1)
+            Dim Dt As DataTable = SQLLib.SelectPrm("Select " & Replace(Txt(F, "defaultValue"), Key, "@p0", , , CompareMethod.Text), Value)
             If SqlError < 0 Or Dt.Rows.Count = 0 Then SQLLib.ClearErrors() : Continue For
             Grid.TextMatrix(R, 4) = Trim(Tools.NullCheck(Dt.Rows(0)(0), "").ToString)
         Next
@@ -141,7 +142,7 @@ Public Class ClsReports
         fieldType = Val(Txt(F, "typeId"))
         comboSql = Txt(F, "comboSql") <> ""
         collock(4) = Txt(F, "FixeDefault") = "True" Or Txt(F, "FixeDefault") = "1"
-        rsOperator = Operators("typeID = " & fieldType)
+        rsOperator = Operators(fieldType)
         Dim Ops As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .DisplayMember = "operatorDesc", .ValueMember = "operatorID", .DataSource = rsOperator}
         Grid.ColumnCollection(3).Editor = Ops
         Dim Values As ComboBox = Nothing
@@ -159,7 +160,7 @@ Public Class ClsReports
     ' After the operator of the current row changed: rsOperator holds it, and the second value is open only for BETWEEN.
     Public Sub operatorsCombo_Change(ByVal Grid As Object)
         Dim Op As Integer = Val(Cell(Grid, Grid.Row, 12))
-        rsOperator = Operators("operatorID = " & Op & " And typeID = " & Val(Cell(Grid, Grid.Row, 10)))
+        rsOperator = Operators(Val(Cell(Grid, Grid.Row, 10)), If(Op = 0, -1, Op))
         operatorIsSelected = rsOperator.Rows.Count > 0
         collock(5) = Not (operatorIsSelected AndAlso Val(Txt(rsOperator.Rows(0), "valueCount")) > 1)
         If operatorIsSelected Then Grid.TextMatrix(Grid.Row, 3) = Txt(rsOperator.Rows(0), "operatorDesc")
@@ -207,7 +208,7 @@ Public Class ClsReports
 
     ' The Default button: the report's default operators and values again.
     Public Sub GetOldUserValueOLE(ByVal Grid As Object, ByVal ReportId As Integer, ByVal SysCode As Integer, ByVal UserCode As Object, ByVal reportTitle As Object, ByVal chkSuppDetail As Object)
-        Dim Rs As DataTable = SQLLib.UseX("Z_vwReportField", "reportId = " & ReportId, Nothing, " fieldClass desc, sequence", 1)
+        Dim Rs As DataTable = SQLLib.SelectPrm("Select * From Z_vwReportField Where reportId = @p0 Order By fieldClass Desc, sequence", ReportId)
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Grid.TextMatrix(Row, 4) = "" : Grid.TextMatrix(Row, 5) = "" : Grid.TextMatrix(Row, 13) = "" : Grid.TextMatrix(Row, 14) = ""
             SetChecked(Grid, Row, False)
@@ -228,7 +229,7 @@ Public Class ClsReports
                         If IsNumber(TypeId) AndAlso IsNumeric(V) Then Return CStr(Val(V))
                         Return "N'" & Replace(V, "'", "''") & "'"
                     End Function
-        Dim O() As DataRow = Operators().Select("operatorID = " & Val(Cell(Grid, Row, 12)) & " And typeID = " & TypeId)
+        Dim O() As DataRow = Operators(TypeId).Select("operatorID = " & Val(Cell(Grid, Row, 12)))
         Dim Sign As String = If(O.Length > 0, Txt(O(0), "operatorSign"), "=")
         If Sign = "" Then Sign = "="
         Dim Name As String = Txt(F, "fieldName")

@@ -65,6 +65,23 @@ Public Module SQLLib
         Return Dt
     End Function
 
+    ' The library's own queries: values as parameters @p0, @p1... on MyCn; errors go to the stack (level 1).
+    Friend Function SelectPrm(ByVal Sql As String, ByVal ParamArray Values() As Object) As DataTable
+        Dim Dt As New DataTable
+        SqlError = 0 : SqlErrorDesc = ""
+        Try
+            Dim Cmd As SqlCommand = NewCommand(Sql, False, Nothing, 200)
+            For I As Integer = 0 To Values.Length - 1
+                Cmd.Parameters.AddWithValue("@p" & I, If(Values(I), DBNull.Value))
+            Next
+            Call New SqlDataAdapter(Cmd).Fill(Dt)
+            Cmd.Dispose()
+        Catch Ex As Exception
+            SetError(Ex, Sql, 0, False)
+        End Try
+        Return Dt
+    End Function
+
     ' SelectX for callers that pass (sql, MsgFlag, timeout, ErrLevel).
     Public Function SelectPX(ByVal SqlStr As String, Optional ByVal MsgFlag As Boolean = False, Optional ByVal pTimeOut As Integer = 200, Optional ByVal ErrLevel As Short = 0) As DataTable
         Return SelectX(SqlStr, Nothing, "", True, ErrLevel, pTimeOut)

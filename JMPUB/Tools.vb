@@ -107,7 +107,7 @@ Public Module Tools
     ' Places the form as the user's profile (Z_LoadFormByProfile, by the form's Tag) says, else centers it.
     Public Sub CFP(ByVal Frm As Form)
         Dim Rs As DataTable = Nothing
-        If Val(Frm.Tag) > 0 Then Rs = SQLLib.SelectX("Select * From Z_LoadFormByProfile Where OpCode=" & Val(Frm.Tag) & " And SysCode=" & objConnect.SystemCode & " And UserCode=" & Val(MyUserCode), ErrLevel:=1)
+        If Val(Frm.Tag) > 0 Then Rs = SQLLib.SelectPrm("Select * From Z_LoadFormByProfile Where OpCode = @p0 And SysCode = @p1 And UserCode = @p2", CInt(Val(Frm.Tag)), objConnect.SystemCode, CInt(Val(MyUserCode)))
         If Rs IsNot Nothing AndAlso Rs.Rows.Count > 0 Then
             Frm.StartPosition = FormStartPosition.Manual
             Frm.Left = Rs.Rows(0)("xleft")
@@ -244,7 +244,7 @@ Public Module Tools
 #Region "Accounts"
     Private Function Lookup(ByVal Table As String, ByVal CodeCol As String, ByVal DescCol As String, ByVal Code As Object) As String
         If Not IsInt(Code) Then Return ""
-        Dim Rs As DataTable = SQLLib.SelectX("Select " & DescCol & " From " & Table & " Where " & CodeCol & " = " & Val(UnFmt(Code)), ErrLevel:=1)
+        Dim Rs As DataTable = SQLLib.SelectPrm("Select " & DescCol & " From " & Table & " Where " & CodeCol & " = @p0", CLng(Val(UnFmt(Code))))
         If Rs.Rows.Count = 0 Then Return ""
         Return Trim(NullCheck(Rs.Rows(0)(0), "").ToString)
     End Function
@@ -269,7 +269,7 @@ Public Module Tools
 
     ' True when the inventory's accounting is closed at the date (yyyymmdd): before its open period (INA_LastState.CalcFDate).
     Public Function invaccend(ByVal InvCode As Integer, ByVal DateNo As Integer) As Boolean
-        Dim Rs As DataTable = SQLLib.UseX("INA_LastState", "InvCode = " & InvCode, ErrLevel:=1)
+        Dim Rs As DataTable = SQLLib.SelectPrm("Select CalcFDate From INA_LastState Where InvCode = @p0", InvCode)
         If Rs.Rows.Count = 0 Then Return False
         Return DateNo < Val(NullCheck(Rs.Rows(0)("CalcFDate"), 0).ToString)
     End Function

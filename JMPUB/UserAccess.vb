@@ -6,7 +6,7 @@ Public Module UserAccess
     ' Loads the rights of the logged-in user's type in the running system (Reload again on every call when True).
     Public Sub DefUser(ByVal ConfigFile As String, ByVal UserID As String, Optional ByVal Reload As Boolean = True)
         If Rights IsNot Nothing And Not Reload Then Exit Sub
-        Rights = SQLLib.SelectX("Select * From Z_UserAccess Where SysCode = " & objConnect.SystemCode & " And UserTypeCode = " & objConnect.UserTypeCode, ErrLevel:=1)
+        Rights = SQLLib.SelectPrm("Select * From Z_UserAccess Where SysCode = @p0 And UserTypeCode = @p1", objConnect.SystemCode, objConnect.UserTypeCode)
     End Sub
 
     ' Rights of the user in the system on the operation; 0 for user or system means the logged-in one (so does a
@@ -24,8 +24,8 @@ Public Module UserAccess
         If Rights IsNot Nothing And UserCode = Val(MyUserCode) And SysCode = objConnect.SystemCode Then
             Rows = Rights.Select("OpCode = " & OpCode)
         Else
-            Rows = SQLLib.SelectX("Select A.* From Z_UserAccess A Inner Join Z_UserSys U On A.SysCode = U.SysCode And A.UserTypeCode = U.UserTypeCode" &
-                                  " Where U.UserCode = " & UserCode & " And A.SysCode = " & SysCode & " And A.OpCode = " & OpCode, ErrLevel:=1).Select()
+            Rows = SQLLib.SelectPrm("Select A.* From Z_UserAccess A Inner Join Z_UserSys U On A.SysCode = U.SysCode And A.UserTypeCode = U.UserTypeCode" &
+                                    " Where U.UserCode = @p0 And A.SysCode = @p1 And A.OpCode = @p2", UserCode, SysCode, OpCode).Select()
         End If
         If Rows.Length = 0 Then Return A
         Dim R As DataRow = Rows(0)

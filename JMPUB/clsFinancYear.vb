@@ -8,11 +8,11 @@ Public Class clsFinancYear
     Public Function FinancYearLoad(ByVal Year As String) As Boolean
         Dim Rs As DataTable
         If Trim(Year) <> "" Then
-            Rs = SQLLib.UseX("A_FinancYearInf", "FinancYear = '" & Replace(Trim(Year), "'", "''") & "'")
+            Rs = SQLLib.SelectPrm("Select * From A_FinancYearInf Where FinancYear = @p0", Trim(Year))
         Else
             Dim Today As Integer = DateConvert.DtoN(DateConvert.sdate())
-            Rs = SQLLib.UseX("A_FinancYearInf", "StartDate <= " & Today & " And EndDate >= " & Today, Nothing, "FinancRow Desc")
-            If Rs.Rows.Count = 0 Then Rs = SQLLib.UseX("A_FinancYearInf", "", Nothing, "FinancRow Desc")
+            Rs = SQLLib.SelectPrm("Select * From A_FinancYearInf Where StartDate <= @p0 And EndDate >= @p0 Order By FinancRow Desc", Today)
+            If Rs.Rows.Count = 0 Then Rs = SQLLib.SelectPrm("Select * From A_FinancYearInf Order By FinancRow Desc")
         End If
         If Rs.Rows.Count = 0 Then Return False
         Financyear = Trim(Rs.Rows(0)("FinancYear").ToString)
