@@ -289,4 +289,198 @@ Public Module SQLLib
         If Missing Then errmsg = " config.mdb خطا در فرمت فيلدهاي    لطفا نسخه بروز اين ديتابيس جايگزين گردد."
         Return True
     End Function
+
+#Region "Copying between two databases (frmSyncDocs)"
+    Private Const SyncDone As String = "اتمام عملیات یکسان سازی بانک های اطلاعاتی..."
+
+    Private Function SyncCn(ByVal Server As String, ByVal Db As String, ByVal User As String, ByVal Pass As String) As SqlConnection
+        Dim Cn As New SqlConnection("Initial Catalog=" & Trim(Db) & ";server=" & Trim(Server) & ";User ID=" & Trim(User) & ";Password=" & Pass & ";Connection Timeout=20")
+        Cn.Open()
+        Return Cn
+    End Function
+
+    Private Function SyncRows(ByVal Cn As SqlConnection, ByVal Sql As String, ByVal ParamArray Values() As Object) As DataTable
+        Dim Cmd As New SqlCommand(Sql, Cn) With {.CommandTimeout = 0}
+        For I As Integer = 0 To Values.Length - 1
+            Cmd.Parameters.AddWithValue("@p" & I, If(Values(I), DBNull.Value))
+        Next
+        Dim Dt As New DataTable
+        Call New SqlDataAdapter(Cmd).Fill(Dt)
+        Return Dt
+    End Function
+
+    ' Creates in D the tables (and the columns) of S that D lacks, then the views, functions and procedures of S that
+    ' D lacks (all of them, again, when AllObjects); with Dependencies the ones that fail are retried while others get
+    ' made; with Logins the users of S whose login D's server has are added to D.
+    Public Function SyncSchema(ByVal worker As ComponentModel.BackgroundWorker, ByVal e As ComponentModel.DoWorkEventArgs, ByVal Dependencies As Boolean,
+                               ByVal AllObjects As Boolean, ByVal ServerS As String, ByVal DbS As String, ByVal ServerD As String, ByVal DbD As String,
+                               ByVal UserS As String, ByVal PassS As String, ByVal UserD As String, ByVal PassD As String, ByVal ErrLevel As Short,
+                               Optional ByVal Logins As Boolean = False) As String
+        Try
+            Using S As SqlConnection = SyncCn(ServerS, DbS, UserS, PassS), D As SqlConnection = SyncCn(ServerD, DbD, UserD, PassD)
+                Dim Cols As DataTable = SyncRows(S, "Select C.TABLE_SCHEMA, C.TABLE_NAME, C.COLUMN_NAME, C.DATA_TYPE, C.CHARACTER_MAXIMUM_LENGTH, C.NUMERIC_PRECISION, C.NUMERIC_SCALE, C.IS_NULLABLE" &
+                                                   " From INFORMATION_SCHEMA.COLUMNS C Join INFORMATION_SCHEMA.TABLES T On T.TABLE_SCHEMA = C.TABLE_SCHEMA And T.TABLE_NAME = C.TABLE_NAME" &
+                                                   " Where T.TABLE_TYPE = 'BASE TABLE' Order By C.TABLE_SCHEMA, C.TABLE_NAME, C.ORDINAL_POSITION")
+                Dim Have As DataTable = SyncRows(D, "Select TABLE_SCHEMA, TABLE_NAME, COLUMN_NAME From INFORMATION_SCHEMA.COLUMNS")
+                Dim Tables = Cols.Rows.Cast(Of DataRow).GroupBy(Function(R) "[" & R("TABLE_SCHEMA").ToString & "].[" & R("TABLE_NAME").ToString & "]").ToList
+                For I As Integer = 0 To Tables.Count - 1
+                    If worker.CancellationPending Then e.Cancel = True : Return ""
+                    worker.ReportProgress(I * 50 \ Math.Max(Tables.Count, 1))
+                    Dim Defs As New List(Of String)
+                    For Each C As DataRow In Tables(I)
+                        Dim Exists As Boolean = Have.Select("TABLE_SCHEMA = '" & C("TABLE_SCHEMA").ToString.Replace("'", "''") & "' And TABLE_NAME = '" & C("TABLE_NAME").ToString.Replace("'", "''") & "' And COLUMN_NAME = '" & C("COLUMN_NAME").ToString.Replace("'", "''") & "'").Length > 0
+                        If Exists Then Continue For
+                        Dim T As String = C("DATA_TYPE").ToString
+                        If Not IsDBNull(C("CHARACTER_MAXIMUM_LENGTH")) Then T &= "(" & If(CInt(C("CHARACTER_MAXIMUM_LENGTH")) < 0, "max", C("CHARACTER_MAXIMUM_LENGTH").ToString) & ")"
+                        If T = "decimal" Or T = "numeric" Then T &= "(" & C("NUMERIC_PRECISION").ToString & "," & C("NUMERIC_SCALE").ToString & ")"
+                        Defs.Add("[" & C("COLUMN_NAME").ToString & "] " & T & If(C("IS_NULLABLE").ToString = "NO", " NOT NULL", " NULL"))
+                    Next
+                    If Defs.Count = 0 Then Continue For
+                    Dim IsNew As Boolean = Have.Select("TABLE_SCHEMA = '" & Tables(I).First()("TABLE_SCHEMA").ToString.Replace("'", "''") & "' And TABLE_NAME = '" & Tables(I).First()("TABLE_NAME").ToString.Replace("'", "''") & "'").Length = 0
+                    Call New SqlCommand(If(IsNew, "Create Table " & Tables(I).Key & " (" & String.Join(", ", Defs) & ")",
+                                           "Alter Table " & Tables(I).Key & " Add " & String.Join(", ", Defs.Select(Function(X) X.Replace(" NOT NULL", " NULL")))), D) With {.CommandTimeout = 0}.ExecuteNonQuery()
+                Next
+                Dim Err As String = SyncModules(worker, e, S, D, If(AllObjects, "All", "Missing"), Dependencies)
+                If Err <> "" Or e.Cancel Then Return Err
+                If Logins Then
+                    For Each U As DataRow In SyncRows(S, "Select name From sys.database_principals Where type In ('S', 'U') And principal_id > 4").Rows
+                        Dim N As String = U("name").ToString
+                        If SyncRows(D, "Select 1 From sys.server_principals Where name = @p0", N).Rows.Count > 0 And SyncRows(D, "Select 1 From sys.database_principals Where name = @p0", N).Rows.Count = 0 Then
+                            Call New SqlCommand("Create User [" & N.Replace("]", "]]") & "] For Login [" & N.Replace("]", "]]") & "]", D).ExecuteNonQuery()
+                        End If
+                    Next
+                End If
+            End Using
+        Catch Ex As Exception
+            PushErr(Ex.Message, ErrLevel + 1)
+            Return Ex.Message
+        End Try
+        worker.ReportProgress(100)
+        Return SyncDone
+    End Function
+
+    ' Makes again in D the views, functions and procedures that were changed in S after their copy in D (all when AllObjects).
+    Public Function SyncSchemaLog(ByVal worker As ComponentModel.BackgroundWorker, ByVal e As ComponentModel.DoWorkEventArgs, ByVal AllObjects As Boolean,
+                                  ByVal ServerS As String, ByVal DbS As String, ByVal ServerD As String, ByVal DbD As String, ByVal UserS As String,
+                                  ByVal PassS As String, ByVal UserD As String, ByVal PassD As String, ByVal ErrLevel As Short) As String
+        Try
+            Using S As SqlConnection = SyncCn(ServerS, DbS, UserS, PassS), D As SqlConnection = SyncCn(ServerD, DbD, UserD, PassD)
+                Dim Err As String = SyncModules(worker, e, S, D, If(AllObjects, "All", "Changed"), True)
+                If Err <> "" Or e.Cancel Then Return Err
+            End Using
+        Catch Ex As Exception
+            PushErr(Ex.Message, ErrLevel + 1)
+            Return Ex.Message
+        End Try
+        worker.ReportProgress(100)
+        Return SyncDone
+    End Function
+
+    ' Copies the views, functions and procedures of S to D: Which = "Missing" (D lacks them), "Changed" (newer in S) or "All".
+    Private Function SyncModules(ByVal worker As ComponentModel.BackgroundWorker, ByVal e As ComponentModel.DoWorkEventArgs, ByVal S As SqlConnection,
+                                 ByVal D As SqlConnection, ByVal Which As String, ByVal Retry As Boolean) As String
+        Dim Mods As DataTable = SyncRows(S, "Select '[' + SCHEMA_NAME(O.schema_id) + '].[' + O.name + ']' As Name, O.type, O.modify_date, M.definition" &
+                                          " From sys.sql_modules M Join sys.objects O On O.object_id = M.object_id Where O.is_ms_shipped = 0 And O.type In ('V', 'P', 'FN', 'IF', 'TF') Order By O.create_date")
+        Dim Todo As New List(Of DataRow), Errors As New Dictionary(Of String, String)
+        For Each M As DataRow In Mods.Rows
+            Dim There As DataTable = SyncRows(D, "Select modify_date From sys.objects Where object_id = OBJECT_ID(@p0)", M("Name"))
+            If Which = "All" Or There.Rows.Count = 0 OrElse (Which = "Changed" And CDate(M("modify_date")) > CDate(There.Rows(0)(0))) Then Todo.Add(M)
+        Next
+        Dim Total As Integer = Math.Max(Todo.Count, 1)
+        Do
+            Dim Failed As New List(Of DataRow)
+            For Each M As DataRow In Todo
+                If worker.CancellationPending Then e.Cancel = True : Return ""
+                worker.ReportProgress(50 + (Total - Todo.Count + Failed.Count) * 50 \ Total)
+                Try
+                    Dim Kind As String = If(M("type").ToString.Trim = "V", "View", If(M("type").ToString.Trim = "P", "Procedure", "Function"))
+                    Dim Drop As New SqlCommand("If OBJECT_ID(@p0) Is Not Null Drop " & Kind & " " & M("Name").ToString, D)
+                    Drop.Parameters.AddWithValue("@p0", M("Name"))
+                    Drop.ExecuteNonQuery()
+                Catch Ex As Exception
+                End Try
+                Try
+                    Call New SqlCommand(M("definition").ToString, D) With {.CommandTimeout = 0}.ExecuteNonQuery()
+                    Errors.Remove(M("Name").ToString)
+                Catch Ex As Exception
+                    Errors(M("Name").ToString) = Ex.Message
+                    Failed.Add(M)
+                End Try
+            Next
+            If Failed.Count = 0 Or Not Retry Or Failed.Count = Todo.Count Then Exit Do
+            Todo = Failed
+        Loop
+        Return String.Join(vbCrLf, Errors.Select(Function(X) X.Key & ": " & X.Value))
+    End Function
+
+    ' Copies rows of S's tables to D (D's rows that fit the filter are replaced): every table when AllObjects, else the
+    ' tables with a FinancYear column; each filtered by the columns it has: FinancYear, DocDate between the dates,
+    ' InvCode (unless -1) and DetailCode2 (unless -1).
+    Public Function SyncData(ByVal worker As ComponentModel.BackgroundWorker, ByVal e As ComponentModel.DoWorkEventArgs, ByRef errmsg As String,
+                             ByVal AllObjects As Boolean, ByVal ServerS As String, ByVal DbS As String, ByVal ServerD As String, ByVal DbD As String,
+                             ByVal FinancYear As String, ByVal DateFrom As String, ByVal DateTo As String, ByVal inv As Integer, ByVal DetailCode2 As Integer,
+                             ByVal UserS As String, ByVal PassS As String, ByVal UserD As String, ByVal PassD As String, ByVal ErrLevel As Short) As String
+        Return SyncTables(worker, e, errmsg, Nothing, AllObjects, ServerS, DbS, ServerD, DbD, FinancYear, DateFrom, DateTo, inv, DetailCode2, UserS, PassS, UserD, PassD, ErrLevel)
+    End Function
+
+    ' SyncData for the accounting documents: A_AccDocuments and their items A_AccDocItems.
+    Public Function SyncDataDoc(ByVal worker As ComponentModel.BackgroundWorker, ByVal e As ComponentModel.DoWorkEventArgs, ByRef errmsg As String,
+                                ByVal AllObjects As Boolean, ByVal ServerS As String, ByVal DbS As String, ByVal ServerD As String, ByVal DbD As String,
+                                ByVal FinancYear As String, ByVal DateFrom As String, ByVal DateTo As String, ByVal inv As Integer, ByVal DetailCode2 As Integer,
+                                ByVal UserS As String, ByVal PassS As String, ByVal UserD As String, ByVal PassD As String, ByVal ErrLevel As Short) As String
+        Return SyncTables(worker, e, errmsg, {"A_AccDocuments", "A_AccDocItems"}, AllObjects, ServerS, DbS, ServerD, DbD, FinancYear, DateFrom, DateTo, inv, DetailCode2, UserS, PassS, UserD, PassD, ErrLevel)
+    End Function
+
+    Private Function SyncTables(ByVal worker As ComponentModel.BackgroundWorker, ByVal e As ComponentModel.DoWorkEventArgs, ByRef errmsg As String, ByVal Only() As String,
+                                ByVal AllObjects As Boolean, ByVal ServerS As String, ByVal DbS As String, ByVal ServerD As String, ByVal DbD As String,
+                                ByVal FinancYear As String, ByVal DateFrom As String, ByVal DateTo As String, ByVal inv As Integer, ByVal DetailCode2 As Integer,
+                                ByVal UserS As String, ByVal PassS As String, ByVal UserD As String, ByVal PassD As String, ByVal ErrLevel As Short) As String
+        errmsg = ""
+        Try
+            Using S As SqlConnection = SyncCn(ServerS, DbS, UserS, PassS), D As SqlConnection = SyncCn(ServerD, DbD, UserD, PassD)
+                Dim Cols As DataTable = SyncRows(S, "Select C.TABLE_SCHEMA, C.TABLE_NAME, C.COLUMN_NAME From INFORMATION_SCHEMA.COLUMNS C Join INFORMATION_SCHEMA.TABLES T" &
+                                                   " On T.TABLE_SCHEMA = C.TABLE_SCHEMA And T.TABLE_NAME = C.TABLE_NAME Where T.TABLE_TYPE = 'BASE TABLE'")
+                Dim Tables = Cols.Rows.Cast(Of DataRow).GroupBy(Function(R) R("TABLE_SCHEMA").ToString & "." & R("TABLE_NAME").ToString).
+                                 Where(Function(G) If(Only IsNot Nothing, Only.Contains(G.First()("TABLE_NAME").ToString, StringComparer.OrdinalIgnoreCase),
+                                                      AllObjects OrElse G.Any(Function(R) String.Compare(R("COLUMN_NAME").ToString, "FinancYear", True) = 0))).ToList
+                If Only IsNot Nothing Then Tables = Tables.OrderBy(Function(G) Array.FindIndex(Only, Function(N) String.Compare(N, G.First()("TABLE_NAME").ToString, True) = 0)).ToList
+                For I As Integer = 0 To Tables.Count - 1
+                    If worker.CancellationPending Then e.Cancel = True : Return ""
+                    worker.ReportProgress(I * 100 \ Math.Max(Tables.Count, 1))
+                    Dim Names = Tables(I).Select(Function(R) R("COLUMN_NAME").ToString.ToLower).ToList
+                    Dim Where As New List(Of String)
+                    If Names.Contains("financyear") Then Where.Add("FinancYear = @p0")
+                    If Names.Contains("docdate") Then Where.Add("DocDate Between @p1 And @p2")
+                    If Names.Contains("invcode") And inv <> -1 Then Where.Add("InvCode = @p3")
+                    If Names.Contains("detailcode2") And DetailCode2 <> -1 Then Where.Add("DetailCode2 = @p4")
+                    If Where.Count = 0 And Not AllObjects And Only Is Nothing Then Continue For
+                    Dim Cond As String = If(Where.Count = 0, "", " Where " & String.Join(" And ", Where))
+                    Dim Name As String = "[" & Tables(I).Key.Replace(".", "].[") & "]"
+                    Dim Prms() As Object = {FinancYear, DateConvert.DtoN(DateFrom), DateConvert.DtoN(DateTo), inv, DetailCode2}
+                    Dim Rows As DataTable = SyncRows(S, "Select * From " & Name & Cond, Prms)
+                    Using T As SqlTransaction = D.BeginTransaction
+                        Dim Del As New SqlCommand("Delete From " & Name & Cond, D, T) With {.CommandTimeout = 0}
+                        For P As Integer = 0 To Prms.Length - 1
+                            Del.Parameters.AddWithValue("@p" & P, Prms(P))
+                        Next
+                        Del.ExecuteNonQuery()
+                        Using Bulk As New SqlBulkCopy(D, SqlBulkCopyOptions.KeepIdentity, T) With {.DestinationTableName = Name, .BulkCopyTimeout = 0}
+                            For Each C As DataColumn In Rows.Columns
+                                Bulk.ColumnMappings.Add(C.ColumnName, C.ColumnName)
+                            Next
+                            Bulk.WriteToServer(Rows)
+                        End Using
+                        T.Commit()
+                    End Using
+                Next
+            End Using
+        Catch Ex As Exception
+            errmsg = Ex.Message
+            PushErr(Ex.Message, ErrLevel + 1)
+            Return Ex.Message
+        End Try
+        worker.ReportProgress(100)
+        Return SyncDone
+    End Function
+#End Region
 End Module
