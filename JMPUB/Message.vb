@@ -1,20 +1,21 @@
 ' Message: the program's message boxes, right-to-left, and its coded messages.
 Public Module Message
     Public Enum MessageCodes
-        msgSaveChanges = 1
+        msgSaveChanges = 100
     End Enum
 
-    ' 14 no write, 15 no modify, 16 no delete, 17 no access: the numbers callers also pass bare.
+    ' The coded messages (Msg and eMsg): 1/2 saved or not, 3 delete?, 4/5 deleted or not, 7 exit?, 12 unsaved changes,
+    ' 14 no write, 15 no modify, 16 no delete, 17 no access.
     Public Enum enmMssg
-        ConectionFail = 1
-        InvalidCode = 2
-        NoEnoughFacility = 3
-        NormalString = 4
-        Req_Inventory = 5
-        SaveComplete = 6
-        SaveNotComplete = 7
-        Under_General_Accounts = 8
-        eValInvalid = 9
+        SaveComplete = 1
+        SaveNotComplete = 2
+        ConectionFail = 21
+        InvalidCode = 22
+        NoEnoughFacility = 23
+        NormalString = 24
+        Req_Inventory = 25
+        Under_General_Accounts = 28
+        eValInvalid = 29
         AcWrite = 14
         CantWriteAcr = 14
         IsNotWrite = 14
@@ -64,40 +65,44 @@ Public Module Message
         nel = 17
     End Enum
 
+    Private Function CodeText(ByVal Code As Integer) As String
+        Select Case Code
+            Case 1 : Return ".ثبت انجام شد"
+            Case 2 : Return ".ثبت انجام نشد"
+            Case 3 : Return "آيا مطمئن به حذف هستيد ؟"
+            Case 4 : Return ".حذف انجام شد"
+            Case 5 : Return ".حذف انجام نشد"
+            Case 7 : Return "آيا مي خواهيد خارج شويد ؟"
+            Case 12 : Return Resource.var_result_item(12)
+            Case 14 : Return "شما اجازه ثبت نداريد."
+            Case 15 : Return "شما اجازه اصلاح نداريد."
+            Case 16 : Return "شما اجازه حذف نداريد."
+            Case 17 : Return "شما اجازه دسترسي به اين قسمت را نداريد."
+            Case 21 : Return "خطا در برقراري ارتباط با سرور"
+            Case 22 : Return "كد نامعتبر است."
+            Case 23 : Return "امكانات لازم براي اين عمل وجود ندارد."
+            Case 25 : Return ".انبار را وارد كنيد"
+            Case 28 : Return "حساب بايد زير مجموعه حسابهاي كل باشد."
+            Case 29 : Return "مقدار نامعتبر است."
+            Case MessageCodes.msgSaveChanges : Return "آيا تغييرات ذخيره شود؟"
+        End Select
+        Return "پيام شماره " & Code
+    End Function
+
+    ' A text, or (digits only) a coded message.
     Public Function Msg(ByVal Prompt As String, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As String = "توجه") As MsgBoxResult
+        If Prompt <> "" AndAlso Prompt.All(Function(C) Char.IsDigit(C)) Then Return Msg(CInt(Prompt), Style, Title)
         Return MsgBox(Prompt, Style Or MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight, Title)
     End Function
 
-    ' Coded messages: 1 (MessageCodes.msgSaveChanges) asks to save, 4 reports success, 5 failure.
-    Public Function Msg(ByVal Code As Integer) As MsgBoxResult
-        Select Case Code
-            Case MessageCodes.msgSaveChanges
-                Return Msg("آيا تغييرات ذخيره شود؟", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
-            Case 4 : Return Msg(".عمليات با موفقيت انجام شد")
-            Case 5 : Return Msg(".عمليات انجام نشد", MsgBoxStyle.Critical)
-        End Select
-        Return Msg("پيام شماره " & Code)
+    Public Function Msg(ByVal Code As Integer, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As String = "توجه") As MsgBoxResult
+        If Code = MessageCodes.msgSaveChanges And Style = MsgBoxStyle.OkOnly Then Style = MsgBoxStyle.YesNo Or MsgBoxStyle.Question
+        Return MsgBox(CodeText(Code), Style Or MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight, Title)
     End Function
 
     ' A coded message (enmMssg) or a text.
     Public Function eMsg(ByVal Code As Object, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
-        Dim S As String
-        If TypeOf Code Is String Then Return Msg(Code, Style)
-        Select Case CInt(Code)
-            Case 1 : S = "خطا در برقراري ارتباط با سرور"
-            Case 2 : S = "كد نامعتبر است."
-            Case 3 : S = "امكانات لازم براي اين عمل وجود ندارد."
-            Case 5 : S = ".انبار را وارد كنيد"
-            Case 6 : S = ".ثبت انجام شد"
-            Case 7 : S = "خطا در ثبت"
-            Case 8 : S = "حساب بايد زير مجموعه حسابهاي كل باشد."
-            Case 9 : S = "مقدار نامعتبر است."
-            Case 14 : S = "شما اجازه ثبت نداريد."
-            Case 15 : S = "شما اجازه اصلاح نداريد."
-            Case 16 : S = "شما اجازه حذف نداريد."
-            Case 17 : S = "شما اجازه دسترسي به اين قسمت را نداريد."
-            Case Else : S = "پيام شماره " & Code
-        End Select
-        Return Msg(S, Style)
+        If TypeOf Code Is String Then Return Msg(CStr(Code), Style)
+        Return Msg(CInt(Code), Style)
     End Function
 End Module
