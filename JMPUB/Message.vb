@@ -89,20 +89,18 @@ Public Module Message
         Return "پيام شماره " & Code
     End Function
 
-    ' A text, or (digits only) a coded message.
-    Public Function Msg(ByVal Prompt As String, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As String = "توجه") As MsgBoxResult
-        If Prompt <> "" AndAlso Prompt.All(Function(C) Char.IsDigit(C)) Then Return Msg(CInt(Prompt), Style, Title)
-        Return MsgBox(Prompt, Style Or MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight, Title)
-    End Function
-
-    Public Function Msg(ByVal Code As Integer, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As String = "توجه") As MsgBoxResult
-        If Code = MessageCodes.msgSaveChanges And Style = MsgBoxStyle.OkOnly Then Style = MsgBoxStyle.YesNo Or MsgBoxStyle.Question
-        Return MsgBox(CodeText(Code), Style Or MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight, Title)
+    ' A text, or a coded message (a number, or a text of digits).
+    Public Function Msg(ByVal Prompt As Object, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As String = "توجه") As MsgBoxResult
+        Dim Text As String = If(IsNothing(Prompt) OrElse IsDBNull(Prompt), "", Prompt.ToString)
+        If Not TypeOf Prompt Is String OrElse (Text <> "" AndAlso Text.All(Function(C) Char.IsDigit(C))) Then
+            If CInt(Prompt) = MessageCodes.msgSaveChanges And Style = MsgBoxStyle.OkOnly Then Style = MsgBoxStyle.YesNo Or MsgBoxStyle.Question
+            Text = CodeText(CInt(Prompt))
+        End If
+        Return MsgBox(Text, Style Or MsgBoxStyle.MsgBoxRtlReading Or MsgBoxStyle.MsgBoxRight, Title)
     End Function
 
     ' A coded message (enmMssg) or a text.
     Public Function eMsg(ByVal Code As Object, Optional ByVal Style As MsgBoxStyle = MsgBoxStyle.OkOnly) As MsgBoxResult
-        If TypeOf Code Is String Then Return Msg(CStr(Code), Style)
-        Return Msg(CInt(Code), Style)
+        Return Msg(Code, Style)
     End Function
 End Module
