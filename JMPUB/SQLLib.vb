@@ -122,7 +122,7 @@ Public Module SQLLib
         End Try
     End Function
 
-    ' Runs a command and returns its reader; Nothing on error. RetVal is the error level.
+    ' Runs a command on MyCn and returns its reader; Nothing on error.
     Public Function ExecuteWithRows(ByRef cmd As String, Optional ByRef MsgFlag As Boolean = False, Optional ByRef pTimeOut As Integer = 200,
                                     Optional ByRef UseSecondCnn As Boolean = False, Optional ByRef cmdMsgFlag As Boolean = True, Optional ByRef ErrLevel As Short = 0,
                                     Optional ByRef OwnTrans As IDbTransaction = Nothing) As SqlDataReader
