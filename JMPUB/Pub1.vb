@@ -43,8 +43,17 @@ Public Module Pub1
     Public rsConfig As DataView
 
     Public RepPath As String = ""
-    Public PubRepPath As String = ""
-    Public Mali_RepPath As String = ""
+    ' The report folder of the running system (objConnect.RepPath) without its closing "\".
+    Public ReadOnly Property PubRepPath As String
+        Get
+            Return mvarrepPath.TrimEnd("\"c)
+        End Get
+    End Property
+    Public ReadOnly Property Mali_RepPath As String
+        Get
+            Return mvarrepPath.TrimEnd("\"c)
+        End Get
+    End Property
     Public Buyer_Company As String = ""
 
     Public cond As String = ""
