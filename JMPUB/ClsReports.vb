@@ -16,8 +16,9 @@ Public Class ClsReports
     Public StrDefValuParam As String = ""
 
 #Region "Grid access"
+    ' A member of the grid library's enum (CellPropertySettings, CellCheckedSettings), found by name in the grid's assembly.
     Private Shared Function Setting(ByVal Grid As Object, ByVal EnumName As String, ByVal Member As String) As Object
-        Return [Enum].Parse(Grid.GetType.Assembly.GetType("C1.Win.C1FlexGrid.Classic." & EnumName), Member)
+        Return [Enum].Parse(Grid.GetType.Assembly.GetTypes().First(Function(T) T.IsEnum AndAlso T.Name = EnumName), Member)
     End Function
     Private Shared Function IsChecked(ByVal Grid As Object, ByVal Row As Integer) As Boolean
         Return CInt(Grid.Cell(Setting(Grid, "CellPropertySettings", "flexcpChecked"), Row, 0, Row, 0)) = CInt(Setting(Grid, "CellCheckedSettings", "flexChecked"))
@@ -64,13 +65,14 @@ Public Class ClsReports
         Next
     End Sub
 
-    ' Puts each field's default operator in columns 3 (text) and 12 (id).
+    ' Puts each field's default operator (defaultOperatorId, or operatorId in the view) in columns 3 (text) and 12 (id).
     Public Sub showDefaultOperators(ByVal Grid As Object, ByVal Rs As DataTable)
         Dim Ops As DataTable = Operators()
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, Row)
-            If F Is Nothing OrElse Val(Txt(F, "defaultOperatorId")) = 0 Then Continue For
-            Dim O() As DataRow = Ops.Select("operatorID = " & Val(Txt(F, "defaultOperatorId")) & " And typeID = " & Val(Txt(F, "typeId")))
+            Dim OpId As Integer = If(F Is Nothing, 0, Val(Txt(F, "defaultOperatorId") & Txt(F, "operatorId")))
+            If OpId = 0 Then Continue For
+            Dim O() As DataRow = Ops.Select("operatorID = " & OpId & " And typeID = " & Val(Txt(F, "typeId")))
             If O.Length = 0 Then Continue For
             Grid.TextMatrix(Row, 12) = Txt(O(0), "operatorID")
             Grid.TextMatrix(Row, 3) = Txt(O(0), "operatorDesc")
