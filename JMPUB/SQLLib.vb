@@ -464,12 +464,18 @@ Public Module SQLLib
                             Del.Parameters.AddWithValue("@p" & P, Prms(P))
                         Next
                         Del.ExecuteNonQuery()
-                        Using Bulk As New SqlBulkCopy(D, SqlBulkCopyOptions.KeepIdentity, T) With {.DestinationTableName = Name, .BulkCopyTimeout = 0}
+                        Dim Ident As Boolean = SyncRows(S, "Select 1 From sys.identity_columns Where object_id = OBJECT_ID(@p0)", Name).Rows.Count > 0
+                        If Ident Then Call New SqlCommand("Set Identity_Insert " & Name & " On", D, T).ExecuteNonQuery()
+                        Dim Ins As New SqlCommand("Insert Into " & Name & " ([" & String.Join("], [", Rows.Columns.Cast(Of DataColumn).Select(Function(C) C.ColumnName)) & "]) Values (" &
+                                                  String.Join(", ", Rows.Columns.Cast(Of DataColumn).Select(Function(C) "@c" & C.Ordinal)) & ")", D, T) With {.CommandTimeout = 0}
+                        For Each Row As DataRow In Rows.Rows
+                            Ins.Parameters.Clear()
                             For Each C As DataColumn In Rows.Columns
-                                Bulk.ColumnMappings.Add(C.ColumnName, C.ColumnName)
+                                Ins.Parameters.AddWithValue("@c" & C.Ordinal, Row(C))
                             Next
-                            Bulk.WriteToServer(Rows)
-                        End Using
+                            Ins.ExecuteNonQuery()
+                        Next
+                        If Ident Then Call New SqlCommand("Set Identity_Insert " & Name & " Off", D, T).ExecuteNonQuery()
                         T.Commit()
                     End Using
                 Next
