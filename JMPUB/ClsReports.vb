@@ -1,7 +1,7 @@
 ' ClsReports: the report generator's engine over its field grid (C1 classic flex grid, late bound) and the report's
-' fields (Z_vwReportField rows). Grid columns: 0 checked, 1 persian name, 2 field name, 3 operator, 4 value, 5 second
-' value, 6 order type, 7 order number, 9 field id, 10 type, 11 second value text, 12 operator id, 13 parameter value,
-' 14 condition text, 17 search code. Operators: Z_ReportOperator (operatorID, operatorDesc, typeID, operatorSign).
+' fields (Z_vwReportField rows). Grid columns: 0 checked, 1 persian name, 3 operator, 4 value, 5 second value, 6 order
+' type, 7 order number, 9 field id, 10 type, 11 second value text, 12 operator id, 13 parameter value, 14 condition text,
+' 17 search code. Operators: Z_ReportOperator (operatorID, typeID, operatorDesc, operatorSign, valueCount).
 Public Class ClsReports
     Public rsReport As DataTable
     Public rsOperator As New DataTable
@@ -16,8 +16,9 @@ Public Class ClsReports
     Public StrDefValuParam As String = ""
 
 #Region "Grid access"
+    ' A member of the grid library's enum (CellPropertySettings, CellCheckedSettings), found by name in the grid's assembly.
     Private Shared Function Setting(ByVal Grid As Object, ByVal EnumName As String, ByVal Member As String) As Object
-        Return [Enum].Parse(Grid.GetType.Assembly.GetType("C1.Win.C1FlexGrid.Classic." & EnumName), Member)
+        Return [Enum].Parse(Grid.GetType.Assembly.GetTypes().First(Function(T) T.IsEnum AndAlso T.Name = EnumName), Member)
     End Function
     Private Shared Function IsChecked(ByVal Grid As Object, ByVal Row As Integer) As Boolean
         Return CInt(Grid.Cell(Setting(Grid, "CellPropertySettings", "flexcpChecked"), Row, 0, Row, 0)) = CInt(Setting(Grid, "CellCheckedSettings", "flexChecked"))
@@ -37,8 +38,9 @@ Public Class ClsReports
         If R Is Nothing OrElse Not R.Table.Columns.Contains(Col) Then Return ""
         Return Trim(Tools.NullCheck(R(Col), "").ToString)
     End Function
-    Private Shared Function Operators(Optional ByVal Where As String = "") As DataTable
-        Return SQLLib.UseX("Z_ReportOperator", Where, Nothing, "operatorID", 1)
+    ' The operators of a type (all types when 0), or the one operator OpId of it.
+    Private Shared Function Operators(Optional ByVal TypeId As Integer = 0, Optional ByVal OpId As Integer = 0) As DataTable
+        Return SQLLib.SelectPrm("Select * From Z_ReportOperator Where (@p0 = 0 Or typeID = @p0) And (@p1 = 0 Or operatorID = @p1) Order By operatorID", TypeId, OpId)
     End Function
     Private Shared Function IsDate(ByVal TypeId As Integer) As Boolean
         Return TypeId = 4 Or TypeId = 5
@@ -54,8 +56,7 @@ Public Class ClsReports
         For Each R As DataRow In Rs.Rows
             If Row >= Grid.Rows Then Grid.Rows = Row + 1
             Grid.TextMatrix(Row, 1) = Txt(R, "persianName")
-            Grid.TextMatrix(Row, 2) = Txt(R, "fieldName")
-            Grid.TextMatrix(Row, 6) = Txt(R, "orderType")
+            Grid.TextMatrix(Row, 6) = If(Txt(R, "orderTypeDesc") <> "", Txt(R, "orderTypeDesc"), If(Val(Txt(R, "orderType")) = 0, "", Txt(R, "orderType")))
             Grid.TextMatrix(Row, 7) = If(Val(Txt(R, "orderNo")) > 0, Txt(R, "orderNo"), "")
             Grid.TextMatrix(Row, 9) = Txt(R, "id")
             Grid.TextMatrix(Row, 10) = Txt(R, "typeId")
@@ -64,13 +65,14 @@ Public Class ClsReports
         Next
     End Sub
 
-    ' Puts each field's default operator in columns 3 (text) and 12 (id).
+    ' Puts each field's default operator (defaultOperatorId, or operatorId in the view) in columns 3 (text) and 12 (id).
     Public Sub showDefaultOperators(ByVal Grid As Object, ByVal Rs As DataTable)
         Dim Ops As DataTable = Operators()
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, Row)
-            If F Is Nothing OrElse Val(Txt(F, "defaultOperatorId")) = 0 Then Continue For
-            Dim O() As DataRow = Ops.Select("operatorID = " & Val(Txt(F, "defaultOperatorId")))
+            Dim OpId As Integer = If(F Is Nothing, 0, Val(Txt(F, "defaultOperatorId") & Txt(F, "operatorId")))
+            If OpId = 0 Then Continue For
+            Dim O() As DataRow = Ops.Select("operatorID = " & OpId & " And typeID = " & Val(Txt(F, "typeId")))
             If O.Length = 0 Then Continue For
             Grid.TextMatrix(Row, 12) = Txt(O(0), "operatorID")
             Grid.TextMatrix(Row, 3) = Txt(O(0), "operatorDesc")
@@ -99,7 +101,7 @@ Public Class ClsReports
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, Row)
             If F Is Nothing Then Continue For
-            If Cell(Grid, Row, 4) = "" Then
+            If Cell(Grid, Row, 4) = "" Or (Cell(Grid, Row, 4) = Txt(F, "defaultValue") And Not IsChecked(Grid, Row)) Then
                 Dim V As String = DefaultOf(F)
                 If V = "" Then Continue For
                 Grid.TextMatrix(Row, 4) = If(IsDate(Val(Txt(F, "typeId"))) AndAlso DateConvert.DtoN(V) < 0, DateConvert.NtoD(V), V)
@@ -128,7 +130,7 @@ Public Class ClsReports
         For R As Integer = Grid.FixedRows To Grid.Rows - 1
             Dim F As DataRow = Field(Grid, Rs, R)
             If F Is Nothing OrElse R = Row OrElse InStr(Txt(F, "defaultValue"), Key, CompareMethod.Text) = 0 Then Continue For
-            Dim Dt As DataTable = SQLLib.SelectX("Select " & Replace(Txt(F, "defaultValue"), Key, "'" & Replace(Value, "'", "''") & "'", , , CompareMethod.Text), ErrLevel:=1)
+            Dim Dt As DataTable = SQLLib.SelectPrm("Select " & Replace(Txt(F, "defaultValue"), Key, "@p0", , , CompareMethod.Text), Value)
             If SqlError < 0 Or Dt.Rows.Count = 0 Then SQLLib.ClearErrors() : Continue For
             Grid.TextMatrix(R, 4) = Trim(Tools.NullCheck(Dt.Rows(0)(0), "").ToString)
         Next
@@ -142,7 +144,7 @@ Public Class ClsReports
         fieldType = Val(Txt(F, "typeId"))
         comboSql = Txt(F, "comboSql") <> ""
         collock(4) = Txt(F, "FixeDefault") = "True" Or Txt(F, "FixeDefault") = "1"
-        rsOperator = Operators("typeID = " & fieldType)
+        rsOperator = Operators(fieldType)
         Dim Ops As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .DisplayMember = "operatorDesc", .ValueMember = "operatorID", .DataSource = rsOperator}
         Grid.ColumnCollection(3).Editor = Ops
         Dim Values As ComboBox = Nothing
@@ -160,9 +162,9 @@ Public Class ClsReports
     ' After the operator of the current row changed: rsOperator holds it, and the second value is open only for BETWEEN.
     Public Sub operatorsCombo_Change(ByVal Grid As Object)
         Dim Op As Integer = Val(Cell(Grid, Grid.Row, 12))
-        rsOperator = Operators("operatorID = " & Op)
+        rsOperator = Operators(Val(Cell(Grid, Grid.Row, 10)), If(Op = 0, -1, Op))
         operatorIsSelected = rsOperator.Rows.Count > 0
-        collock(5) = Not (operatorIsSelected AndAlso UCase(Txt(rsOperator.Rows(0), "operatorSign")) = "BETWEEN")
+        collock(5) = Not (operatorIsSelected AndAlso Val(Txt(rsOperator.Rows(0), "valueCount")) > 1)
         If operatorIsSelected Then Grid.TextMatrix(Grid.Row, 3) = Txt(rsOperator.Rows(0), "operatorDesc")
     End Sub
 
@@ -208,7 +210,7 @@ Public Class ClsReports
 
     ' The Default button: the report's default operators and values again.
     Public Sub GetOldUserValueOLE(ByVal Grid As Object, ByVal ReportId As Integer, ByVal SysCode As Integer, ByVal UserCode As Object, ByVal reportTitle As Object, ByVal chkSuppDetail As Object)
-        Dim Rs As DataTable = SQLLib.UseX("Z_vwReportField", "reportId = " & ReportId, Nothing, " fieldClass desc, sequence", 1)
+        Dim Rs As DataTable = SQLLib.SelectPrm("Select * From Z_vwReportField Where reportId = @p0 Order By fieldClass Desc, sequence", ReportId)
         For Row As Integer = Grid.FixedRows To Grid.Rows - 1
             Grid.TextMatrix(Row, 4) = "" : Grid.TextMatrix(Row, 5) = "" : Grid.TextMatrix(Row, 13) = "" : Grid.TextMatrix(Row, 14) = ""
             SetChecked(Grid, Row, False)
@@ -229,7 +231,7 @@ Public Class ClsReports
                         If IsNumber(TypeId) AndAlso IsNumeric(V) Then Return CStr(Val(V))
                         Return "N'" & Replace(V, "'", "''") & "'"
                     End Function
-        Dim O() As DataRow = Operators().Select("operatorID = " & Val(Cell(Grid, Row, 12)))
+        Dim O() As DataRow = Operators(TypeId).Select("operatorID = " & Val(Cell(Grid, Row, 12)))
         Dim Sign As String = If(O.Length > 0, Txt(O(0), "operatorSign"), "=")
         If Sign = "" Then Sign = "="
         Dim Name As String = Txt(F, "fieldName")
@@ -252,7 +254,7 @@ Public Class ClsReports
             If Not Cols.Contains(Txt(F, "fieldName")) Then Cols.Add(Txt(F, "fieldName")) : Names.Add(Txt(F, "persianName"))
             Dim C As String = Condition(Grid, Rs, Row)
             If C <> "" Then Conds.Add("(" & C & ")")
-            If Val(Cell(Grid, Row, 7)) > 0 And Not Orders.ContainsKey(Val(Cell(Grid, Row, 7))) Then Orders.Add(Val(Cell(Grid, Row, 7)), Txt(F, "fieldName") & If(UCase(Cell(Grid, Row, 6)).StartsWith("DESC") Or Cell(Grid, Row, 6) = "نزولي", " DESC", ""))
+            If Val(Cell(Grid, Row, 7)) > 0 And Not Orders.ContainsKey(Val(Cell(Grid, Row, 7))) Then Orders.Add(Val(Cell(Grid, Row, 7)), Txt(F, "fieldName") & If(Cell(Grid, Row, 6) = "2" Or UCase(Cell(Grid, Row, 6)).StartsWith("DESC") Or Cell(Grid, Row, 6).StartsWith("نزول"), " DESC", ""))
         Next
         columnName = If(ForView, Names.ToArray, Nothing)
         Dim Sql As String = "SELECT " & If(Check1 IsNot Nothing AndAlso Check1.Checked AndAlso Val(txtRecordNumber.Text) > 0, "TOP " & CInt(Val(txtRecordNumber.Text)) & " ", "") &
