@@ -20,8 +20,6 @@ namespace DevExpress.XtraEditors.Controls
     public enum EditValueChangedFiringMode { Default, Buffered }
     public enum PopupCloseMode { Normal, Cancel, Immediate, ButtonClick, CloseUpKey }
     public enum PictureSizeMode { Clip, Stretch, Zoom, StretchHorizontal, StretchVertical, Squeeze }
-    public enum SearchMode { OnlyInPopup, AutoComplete, AutoFilter, AutoSearch }
-    public enum HeaderClickMode { Default, AutoSearch, Sorting }
 
     public class EditorButtonImageOptions
     {
@@ -111,28 +109,6 @@ namespace DevExpress.XtraEditors.Controls
 
     public class QueryResultValueEventArgs : EventArgs { public object Value { get; set; } }
     public delegate void QueryResultValueEventHandler(object sender, QueryResultValueEventArgs e);
-    public class QueryDisplayTextEventArgs : EventArgs
-    {
-        public QueryDisplayTextEventArgs(object value, string text) { EditValue = value; DisplayText = text; }
-        public object EditValue { get; }
-        public string DisplayText { get; set; }
-    }
-    public delegate void QueryDisplayTextEventHandler(object sender, QueryDisplayTextEventArgs e);
-    public class CustomDisplayTextEventArgs : EventArgs
-    {
-        public CustomDisplayTextEventArgs(object value, string text) { Value = value; DisplayText = text; }
-        public object Value { get; }
-        public string DisplayText { get; set; }
-    }
-    public delegate void CustomDisplayTextEventHandler(object sender, CustomDisplayTextEventArgs e);
-    public class ProcessNewValueEventArgs : EventArgs
-    {
-        public ProcessNewValueEventArgs(object value) { DisplayValue = value; }
-        public object DisplayValue { get; set; }
-        public bool Handled { get; set; }
-    }
-    public delegate void ProcessNewValueEventHandler(object sender, ProcessNewValueEventArgs e);
-
     public class RadioGroupItem
     {
         public RadioGroupItem() { }
@@ -175,23 +151,6 @@ namespace DevExpress.XtraEditors.Controls
     public class ComboBoxItemCollection : NotifyingCollection<object>
     {
         public new int Add(object item) { base.Add(item); return Count - 1; }
-    }
-
-    public class ImageComboBoxItem : ComboBoxItem
-    {
-        public ImageComboBoxItem() { }
-        public ImageComboBoxItem(object value) : base(value) { Description = Convert.ToString(value); }
-        public ImageComboBoxItem(string description, object value) : base(value) { Description = description; }
-        public ImageComboBoxItem(string description, object value, int imageIndex) : this(description, value) { ImageIndex = imageIndex; }
-        public ImageComboBoxItem(string description, int imageIndex) : this(description, (object)description, imageIndex) { }
-        public string Description { get; set; }
-        public int ImageIndex { get; set; } = -1;
-        public override string ToString() => Description;
-    }
-    public class ImageComboBoxItemCollection : ComboBoxItemCollection
-    {
-        public int Add(string description, object value, int imageIndex) => Add(new ImageComboBoxItem(description, value, imageIndex));
-        public ImageComboBoxItem GetItem(object value) => this.OfType<ImageComboBoxItem>().FirstOrDefault(i => ValueCompare.Same(i.Value, value));
     }
 
     public class CheckedListBoxItem
@@ -291,6 +250,5 @@ namespace DevExpress.XtraEditors.Mask
         public bool BeepOnError { get; set; }
         public AutoCompleteType AutoComplete { get; set; }
         public System.Globalization.CultureInfo Culture { get; set; }
-        public void Assign(MaskProperties m) { MaskType = m.MaskType; EditMask = m.EditMask; UseMaskAsDisplayFormat = m.UseMaskAsDisplayFormat; PlaceHolder = m.PlaceHolder; SaveLiteral = m.SaveLiteral; }
     }
 }

@@ -25,7 +25,6 @@ namespace DevExpress.XtraEditors
     public enum SplitFixedPanel { None, Panel1, Panel2 }
     public enum FindMode { Default, Always, FindClick }
     public enum HighlightStyle { Default, Standard, Skinned }
-    public enum BaseButtonImageLocation { Default }
 
     public class XtraForm : Form
     {
@@ -40,45 +39,6 @@ namespace DevExpress.XtraEditors
     }
     public enum FormShowMode { Default, AfterInitialization }
     public class ImageOptionsForm { public Image Image { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; }
-
-    public class XtraUserControl : UserControl
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-    }
-
-    public class XtraScrollableControl : ScrollableControl
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-    }
-
-    public static class XtraMessageBox
-    {
-        public static bool AllowHtmlText { get; set; }
-        public static DefaultBoolean SmartTextWrap { get; set; }
-        public static DialogResult Show(string text) => MessageBox.Show(text);
-        public static DialogResult Show(string text, string caption) => MessageBox.Show(text, caption);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(text, caption, buttons);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton def) => MessageBox.Show(text, caption, buttons, icon, def);
-        public static DialogResult Show(IWin32Window owner, string text) => MessageBox.Show(owner, text);
-        public static DialogResult Show(IWin32Window owner, string text, string caption) => MessageBox.Show(owner, text, caption);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(owner, text, caption, buttons);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(owner, text, caption, buttons, icon);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton def) => MessageBox.Show(owner, text, caption, buttons, icon, def);
-        public static DialogResult Show(UserLookAndFeel lookAndFeel, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
-    }
-
-    public class StyleController : Component
-    {
-        public StyleController() { }
-        public StyleController(IContainer c) { c?.Add(this); }
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public BorderStyles BorderStyle { get; set; }
-    }
 
     public class SimpleButtonImageOptions
     {
@@ -143,23 +103,7 @@ namespace DevExpress.XtraEditors
         public ToolTipController ToolTipController { get; set; }
         public new BorderStyles BorderStyle { get; set; }
         public bool ShowLineShadow { get; set; }
-        public event EventHandler<HyperlinkClickEventArgs> HyperlinkClick;
     }
-    public class HyperlinkClickEventArgs : EventArgs { public string Link { get; set; } public string Text { get; set; } }
-
-    public class PanelControl : Panel, ISupportInitialize
-    {
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public new BorderStyles BorderStyle { get => bs; set { bs = value; base.BorderStyle = value == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None : System.Windows.Forms.BorderStyle.FixedSingle; } }
-        BorderStyles bs;
-        public bool AllowTouchScroll { get; set; }
-        public ContentImageOptions ContentImageOptions { get; } = new ContentImageOptions();
-        public Image ContentImage { get => BackgroundImage; set => BackgroundImage = value; }
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-    public class ContentImageOptions { public Image Image { get; set; } }
 
     public class GroupControl : GroupBox, ISupportInitialize
     {
@@ -197,8 +141,6 @@ namespace DevExpress.XtraEditors
             get => Panel1Collapsed ? SplitPanelVisibility.Panel2 : Panel2Collapsed ? SplitPanelVisibility.Panel1 : SplitPanelVisibility.Both;
             set { Panel1Collapsed = value == SplitPanelVisibility.Panel2; Panel2Collapsed = value == SplitPanelVisibility.Panel1; }
         }
-        public bool Collapsed { get => Panel1Collapsed || Panel2Collapsed; set { if (value) Panel2Collapsed = true; else Panel1Collapsed = Panel2Collapsed = false; } }
-        public SplitFixedPanel CollapsePanel { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public bool ShowCaption { get; set; }
@@ -287,14 +229,13 @@ namespace DevExpress.XtraEditors
         public override ContextMenuStrip ContextMenuStrip { get => base.ContextMenuStrip; set { base.ContextMenuStrip = value; if (Inner != null) Inner.ContextMenuStrip = value; } }
 
         public virtual object EditValue { get => editValue; set => SetEditValue(value, true); }
-        public object OldEditValue { get; private set; }
         internal void SetEditValue(object value, bool show)
         {
             if (Equals(editValue, value)) { if (show) Show(); return; }
             var ch = new ChangingEventArgs(editValue, value);
             OnEditValueChanging(ch);
             if (ch.Cancel) { Show(); return; }
-            OldEditValue = editValue; editValue = ch.NewValue; IsModified = true;
+            editValue = ch.NewValue;
             if (show || !Equals(ch.NewValue, value)) Show();
             OnEditValueChanged();
         }
@@ -314,7 +255,6 @@ namespace DevExpress.XtraEditors
         protected override void OnCreateControl() { base.OnCreateControl(); if (!applied) OnPropertiesChanged(); }
         public virtual string DisplayText => props.GetDisplayText(editValue);
         public bool ReadOnly { get => props.ReadOnly; set => props.ReadOnly = value; }
-        public bool IsModified { get; set; }
         public bool EnterMoveNextControl { get; set; }
         public string ErrorText { get => errorText; set { errorText = value; ErrorTip.SetToolTip(this, value); } }
         string errorText;
@@ -326,14 +266,12 @@ namespace DevExpress.XtraEditors
         public ToolTipIconType ToolTipIconType { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public ToolTipController ToolTipController { get; set; }
-        public StyleController StyleController { get; set; }
         public object MenuManager { get; set; }
         public bool AutoSizeInLayoutControl { get; set; }
         public BorderStyles BorderStyle { get; set; }
         public DefaultBoolean AllowHtmlTextInToolTip { get; set; }
         public bool InplaceType { get; set; }
         public bool IsEditorActive => Focused;
-        public bool DoValidate() { var e = new CancelEventArgs(); OnValidating(e); if (!e.Cancel) OnValidated(EventArgs.Empty); return !e.Cancel; }
         public virtual void SelectAll() { if (Inner is TextBoxBase t) t.SelectAll(); else if (Inner is ComboBox c) c.SelectAll(); }
         public virtual void Reset() => EditValue = null;
         public void RefreshEditValue() => Show();
@@ -368,23 +306,17 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemTextEdit();
         protected override Control CreateInner() => new TextBox();
         public new RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)base.Properties;
-        public TextBoxBase MaskBox => Inner as TextBoxBase;
         protected TextBox Box => Inner as TextBox;
         public int SelectionStart { get => Box?.SelectionStart ?? 0; set { if (Box != null) Box.SelectionStart = value; } }
         public int SelectionLength { get => Box?.SelectionLength ?? 0; set { if (Box != null) Box.SelectionLength = value; } }
         public string SelectedText { get => Box?.SelectedText ?? ""; set { if (Box != null) Box.SelectedText = value; } }
         public void Select(int start, int length) => Box?.Select(start, length);
         public void DeselectAll() => Box?.DeselectAll();
-        public void Copy() => Box?.Copy();
-        public void Paste() => Box?.Paste();
-        public void Cut() => Box?.Cut();
-        public void Undo() => Box?.Undo();
-        public void ScrollToCaret() => Box?.ScrollToCaret();
         public HorzAlignment TextAlign { get; set; }
         protected override void ShowValue()
         {
             if (Box == null) return;
-            var v = Properties.RaiseFormat(EditValue);
+            var v = EditValue;
             Box.Text = Box.Focused && !(Properties.Mask.MaskType == MaskType.Numeric && RepositoryItemTextEdit.IsNumber(v)) ? Convert.ToString(v) : Properties.GetDisplayText(v);
         }
         protected internal override void OnPropertiesChanged()
@@ -417,7 +349,7 @@ namespace DevExpress.XtraEditors
                 v = text.Trim() == "" ? null : decimal.TryParse(Latin(text), NumberStyles.Number | NumberStyles.AllowCurrencySymbol, CultureInfo.CurrentCulture, out var d) ? d : (object)text;
             else if (m.MaskType == MaskType.DateTime || m.MaskType == MaskType.DateTimeAdvancingCaret)
                 v = text.Trim() == "" ? null : DateTime.TryParseExact(text, m.EditMask, CultureInfo.CurrentCulture, DateTimeStyles.None, out var dt) || DateTime.TryParse(text, out dt) ? dt : (object)text;
-            return Properties.RaiseParse(v);
+            return v;
         }
         void MaskKey(TextBox b, KeyPressEventArgs e)
         {
@@ -449,7 +381,7 @@ namespace DevExpress.XtraEditors
         public ButtonEdit() { }
         protected override RepositoryItem CreateProperties() => new RepositoryItemButtonEdit();
         public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)base.Properties;
-        public event ButtonPressedEventHandler ButtonClick, ButtonPressed;
+        public event ButtonPressedEventHandler ButtonClick;
         protected internal override void OnPropertiesChanged()
         {
             foreach (var b in buttons) { Controls.Remove(b); b.Dispose(); }
@@ -466,14 +398,7 @@ namespace DevExpress.XtraEditors
             base.OnPropertiesChanged();
             if (Box != null && Properties.TextEditStyle == TextEditStyles.DisableTextEditor) Box.ReadOnly = true;
         }
-        public void PerformClick(EditorButton button)
-        {
-            if (Properties.ReadOnly && !(this is PopupBaseEdit)) { }
-            var e = new ButtonPressedEventArgs(button);
-            OnButtonPressed(e);
-            OnClickButton(e);
-        }
-        protected virtual void OnButtonPressed(ButtonPressedEventArgs e) { ButtonPressed?.Invoke(this, e); Properties.RaiseButtonPressed(this, e); }
+        public void PerformClick(EditorButton button) => OnClickButton(new ButtonPressedEventArgs(button));
         protected virtual void OnClickButton(ButtonPressedEventArgs e) { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); }
     }
 
@@ -482,16 +407,15 @@ namespace DevExpress.XtraEditors
         ToolStripDropDown drop;
         protected override RepositoryItem CreateProperties() => new RepositoryItemPopupBase();
         public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)base.Properties;
-        public event CancelEventHandler QueryPopUp, QueryCloseUp;
+        public event CancelEventHandler QueryPopUp;
         public event EventHandler Popup;
         public event CloseUpEventHandler CloseUp;
         public event ClosedEventHandler Closed;
-        public bool IsPopupOpen => drop != null && drop.Visible;
         protected override void OnClickButton(ButtonPressedEventArgs e)
         {
             base.OnClickButton(e);
             var k = e.Button.Kind;
-            if (k == ButtonPredefines.Combo || k == ButtonPredefines.DropDown || k == ButtonPredefines.Down) { if (IsPopupOpen) ClosePopup(); else ShowPopup(); }
+            if (k == ButtonPredefines.Combo || k == ButtonPredefines.DropDown || k == ButtonPredefines.Down) { if (drop != null) ClosePopup(); else ShowPopup(); }
         }
         // The control the drop-down shows; null when this editor has none.
         protected virtual Control CreatePopupControl() => null;
@@ -523,7 +447,6 @@ namespace DevExpress.XtraEditors
             d?.Dispose();
         }
         public virtual void ClosePopup() => drop?.Close(ToolStripDropDownCloseReason.CloseCalled);
-        public void CancelPopup() => drop?.Close(ToolStripDropDownCloseReason.Keyboard);
     }
 
     // Editors whose hosted control is a ComboBox (item list or data source rows).
@@ -541,7 +464,7 @@ namespace DevExpress.XtraEditors
         protected virtual void OnSelectedIndexChanged() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); (base.Properties as RepositoryItemComboBox)?.RaiseSelectedIndexChanged(this); }
         protected virtual IList ItemSource => new object[0];
         protected virtual object ItemValue(int index) => index >= 0 && index < ItemSource.Count ? ValueOf(ItemSource[index]) : (Combo.DropDownStyle == ComboBoxStyle.DropDown ? Combo.Text : null);
-        protected virtual object ValueOf(object item) => item is ImageComboBoxItem i ? i.Value : item;
+        protected virtual object ValueOf(object item) => item;
         protected virtual int IndexOfValue(object value) { var l = ItemSource; for (int i = 0; i < l.Count; i++) if (ValueCompare.Same(ValueOf(l[i]), value)) return i; return -1; }
         protected virtual void FillItems() { Combo.Items.Clear(); foreach (var i in ItemSource) Combo.Items.Add(i); }
         protected virtual ComboBoxStyle ComboStyle => Properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
@@ -583,13 +506,6 @@ namespace DevExpress.XtraEditors
         protected override IList ItemSource => Properties.Items;
     }
 
-    public class ImageComboBoxEdit : ComboBoxEdit
-    {
-        protected override RepositoryItem CreateProperties() => new RepositoryItemImageComboBox();
-        public new RepositoryItemImageComboBox Properties => (RepositoryItemImageComboBox)base.Properties;
-        protected override ComboBoxStyle ComboStyle => ComboBoxStyle.DropDownList;
-    }
-
     public class LookUpEditBase : ListEditBase
     {
         IList rows = new object[0];
@@ -607,9 +523,7 @@ namespace DevExpress.XtraEditors
         }
         protected override void ShowValue() { int i = IndexOfValue(EditValue); if (Combo.SelectedIndex != i) Combo.SelectedIndex = i; }
         public object GetSelectedDataRow() => Combo.SelectedIndex >= 0 && Combo.SelectedIndex < rows.Count ? rows[Combo.SelectedIndex] : null;
-        public object GetColumnValue(string fieldName) => RepositoryItemLookUpEditBase.Field(GetSelectedDataRow(), fieldName);
         public int ItemIndex { get => SelectedIndex; set => SelectedIndex = value; }
-        public object GetDataSourceRowByKeyValue(object key) => Properties.GetDataSourceRowByKeyValue(key);
     }
 
     public class LookUpEdit : LookUpEditBase
@@ -670,10 +584,7 @@ namespace DevExpress.XtraEditors
             if (Box != null) Box.Text = Properties.JoinChecked(true);
         }
         public void SetEditValue(object value) => EditValue = value;
-        public void CheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Checked; RefreshChecked(); }
-        public void UnCheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Unchecked; RefreshChecked(); }
-        public void RefreshChecked() => EditValue = Properties.JoinChecked(false);
-        public object GetCheckedItems() => Properties.JoinChecked(false);
+        public void CheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Checked; EditValue = Properties.JoinChecked(false); }
         protected internal override void OnPropertiesChanged() { base.OnPropertiesChanged(); if (Box != null) Box.ReadOnly = true; }
     }
 
@@ -682,7 +593,6 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemPopupContainerEdit();
         public new RepositoryItemPopupContainerEdit Properties => (RepositoryItemPopupContainerEdit)base.Properties;
         public event QueryResultValueEventHandler QueryResultValue;
-        public event QueryDisplayTextEventHandler QueryDisplayText;
         Control oldParent;
         protected override Control CreatePopupControl()
         {
@@ -702,9 +612,7 @@ namespace DevExpress.XtraEditors
         }
         protected override void ShowValue()
         {
-            var t = Properties.GetDisplayText(EditValue);
-            var a = new QueryDisplayTextEventArgs(EditValue, t); QueryDisplayText?.Invoke(this, a);
-            if (Box != null) Box.Text = Properties.RaiseQueryDisplayText(this, EditValue, a.DisplayText);
+            if (Box != null) Box.Text = Properties.GetDisplayText(EditValue);
         }
     }
 
@@ -730,14 +638,6 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemCalcEdit();
         public new RepositoryItemCalcEdit Properties => (RepositoryItemCalcEdit)base.Properties;
         public decimal Value { get => EditValue == null || EditValue is DBNull ? 0 : Convert.ToDecimal(EditValue); set => EditValue = value; }
-    }
-
-    public class SpinEdit : ButtonEdit
-    {
-        public SpinEdit() { Properties.Mask.MaskType = MaskType.Numeric; }
-        protected override RepositoryItem CreateProperties() => new RepositoryItemSpinEdit();
-        public new RepositoryItemSpinEdit Properties => (RepositoryItemSpinEdit)base.Properties;
-        public decimal Value { get => EditValue == null || EditValue is DBNull || !decimal.TryParse(Convert.ToString(EditValue), out var d) ? 0 : d; set => EditValue = value; }
     }
 
     public class MemoEdit : TextEdit
@@ -787,7 +687,6 @@ namespace DevExpress.XtraEditors
             base.OnPropertiesChanged();
         }
         public override string Text { get => Properties.Caption; set => Properties.Caption = value; }
-        public void Toggle() => Checked = !Checked;
     }
 
     public class ToggleSwitch : CheckEdit
@@ -875,7 +774,6 @@ namespace DevExpress.XtraEditors
             Picture.SizeMode = m == PictureSizeMode.Clip ? PictureBoxSizeMode.Normal : m == PictureSizeMode.Stretch ? PictureBoxSizeMode.StretchImage : PictureBoxSizeMode.Zoom;
             base.OnPropertiesChanged();
         }
-        public void LoadImage() { using (var d = new OpenFileDialog()) if (d.ShowDialog() == DialogResult.OK) EditValue = System.IO.File.ReadAllBytes(d.FileName); }
     }
 }
 

@@ -39,14 +39,10 @@ namespace DevExpress.XtraLayout
         public Size MinSize { get; set; }
         public Size MaxSize { get; set; }
         public Size TextSize { get; set; }
-        public bool TextVisible { get; set; } = true;
         public Locations TextLocation { get; set; }
         public Utils.Padding Padding { get; set; }
         public Utils.Padding Spacing { get; set; }
         public Utils.LayoutVisibility Visibility { get; set; }
-        public SizeConstraintsType SizeConstraintsType { get; set; }
-        public TextAlignModeItem TextAlignMode { get; set; }
-        public AppearanceObject AppearanceItemCaption { get; } = new AppearanceObject();
         public object Tag { get; set; }
         public int Width { get => Size.Width; set => Size = new Size(value, Size.Height); }
         public int Height { get => Size.Height; set => Size = new Size(Size.Width, value); }
@@ -58,14 +54,11 @@ namespace DevExpress.XtraLayout
     public class LayoutControlItem : BaseLayoutItem
     {
         public Control Control { get; set; }
-        public bool AllowHtmlStringInCaption { get; set; }
     }
-    public class EmptySpaceItem : BaseLayoutItem { }
 
     public class OptionsItemText
     {
         public int TextToControlDistance { get; set; }
-        public TextAlignModeGroup TextAlignMode { get; set; }
     }
     public enum TextAlignModeGroup { UseParentOptions, AlignLocal, AlignWithChildren, AutoSize, CustomSize }
 
@@ -79,71 +72,17 @@ namespace DevExpress.XtraLayout
     {
         public LayoutGroup() { Items.Owner = this; }
         public LayoutItemCollection Items { get; } = new LayoutItemCollection();
-        public bool GroupBordersVisible { get; set; } = true;
-        public bool EnableIndentsWithoutBorders { get; set; }
         public GroupElementLocation HeaderButtonsLocation { get; set; }
         public OptionsItemText OptionsItemText { get; } = new OptionsItemText();
-        public AppearanceObject AppearanceGroup { get; } = new AppearanceObject();
-        public bool ExpandButtonVisible { get; set; }
         public bool Expanded { get; set; } = true;
         public LayoutControlItem AddItem(string text, Control control) { var i = new LayoutControlItem { Text = text, Control = control, Parent = this }; Items.Add(i); return i; }
     }
     public class LayoutControlGroup : LayoutGroup { }
-
-    // A panel that places its items' controls one under another, each with its caption.
-    public class LayoutControl : Panel, ISupportInitialize
-    {
-        public LayoutControl() { Root = new LayoutControlGroup(); }
-        public LayoutControlGroup Root { get; set; }
-        public List<BaseLayoutItem> HiddenItems { get; } = new List<BaseLayoutItem>();
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
 }
-
-namespace DevExpress.XtraLayout.Customization { }
 
 namespace DevExpress.XtraSplashScreen
 {
-    public enum SplashFormStartPosition { Default, Manual }
-    public class SplashScreenManager : Component
-    {
-        Form wait;
-        public SplashScreenManager() { }
-        public SplashScreenManager(Form parent, Type splashFormType, bool useFadeIn, bool useFadeOut) { ParentForm = parent; }
-        public Form ParentForm { get; set; }
-        public bool IsSplashFormVisible => wait != null;
-        public string Caption { get; set; } = "";
-        public string Description { get; set; } = "";
-        public void ShowWaitForm()
-        {
-            if (wait != null) return;
-            wait = new Form { FormBorderStyle = FormBorderStyle.FixedToolWindow, StartPosition = FormStartPosition.CenterScreen, Size = new Size(260, 80), ControlBox = false, TopMost = true, ShowInTaskbar = false, Text = Caption };
-            wait.Controls.Add(new Label { Text = Description, Dock = DockStyle.Fill, TextAlign = ContentAlignment.MiddleCenter });
-            wait.Show(ParentForm);
-            Application.DoEvents();
-        }
-        public void CloseWaitForm() { wait?.Close(); wait?.Dispose(); wait = null; }
-        public void SetWaitFormCaption(string caption) { Caption = caption; if (wait != null) wait.Text = caption; }
-        public void SetWaitFormDescription(string description) { Description = description; if (wait != null) wait.Controls[0].Text = description; Application.DoEvents(); }
-        public static SplashScreenManager Default { get; private set; }
-        public static void ShowForm(Type type) { Default = new SplashScreenManager(); Default.ShowWaitForm(); }
-        public static void ShowForm(Form parent, Type type, bool fadeIn, bool fadeOut, bool throwIfShown) { Default = new SplashScreenManager(parent, type, fadeIn, fadeOut); Default.ShowWaitForm(); }
-        public static void CloseForm() { Default?.CloseWaitForm(); Default = null; }
-        public static void CloseForm(bool throwIfNotShown) => CloseForm();
-    }
-}
-
-namespace DevExpress.XtraWaitForm
-{
-    public class ProgressPanel : Panel
-    {
-        public string Caption { get; set; }
-        public string Description { get; set; }
-        public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceDescription { get; } = new AppearanceObject();
-    }
+    public class SplashScreenManager : Component { }
 }
 
 namespace DevExpress.Xpo
@@ -212,8 +151,6 @@ namespace DevExpress.DataAccess
 {
     public enum DocumentLoadingBehavior { Prompt, LoadSafely, LoadAsIs }
 }
-namespace DevExpress.DataAccess.ConnectionParameters { }
-namespace DevExpress.DataAccess.Sql { }
 namespace DevExpress.DataAccess.Excel
 {
     public class ExcelDataSource : Component

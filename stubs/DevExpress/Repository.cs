@@ -45,13 +45,11 @@ namespace DevExpress.XtraEditors.Repository
         public BaseEdit OwnerEdit => Owner;
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
-        public event CustomDisplayTextEventHandler CustomDisplayText;
         public event EventHandler Click, DoubleClick, Enter, Leave, Validated;
         public event KeyEventHandler KeyDown, KeyUp;
         public event KeyPressEventHandler KeyPress;
         public event MouseEventHandler MouseDown, MouseUp;
         public event CancelEventHandler Validating;
-        public event ConvertEditValueEventHandler ParseEditValue, FormatEditValue;
         internal void RaiseEditValueChanged(object s, EventArgs e) => EditValueChanged?.Invoke(s, e);
         internal void RaiseEditValueChanging(object s, ChangingEventArgs e) => EditValueChanging?.Invoke(s, e);
         internal void RaiseClick(object s, EventArgs e) => Click?.Invoke(s, e);
@@ -65,23 +63,15 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseKeyPress(object s, KeyPressEventArgs e) => KeyPress?.Invoke(s, e);
         internal void RaiseMouseDown(object s, MouseEventArgs e) => MouseDown?.Invoke(s, e);
         internal void RaiseMouseUp(object s, MouseEventArgs e) => MouseUp?.Invoke(s, e);
-        internal object RaiseParse(object v) { if (ParseEditValue == null) return v; var a = new ConvertEditValueEventArgs(v); ParseEditValue(Owner ?? (object)this, a); return a.Value; }
-        internal object RaiseFormat(object v) { if (FormatEditValue == null) return v; var a = new ConvertEditValueEventArgs(v); FormatEditValue(Owner ?? (object)this, a); return a.Value; }
         protected void Changed() { if (updates == 0) Owner?.OnPropertiesChanged(); }
         public void BeginUpdate() => updates++;
         public void EndUpdate() { if (--updates <= 0) { updates = 0; Changed(); } }
         public void BeginInit() => updates++;
         public void EndInit() => EndUpdate();
-        public virtual void Assign(RepositoryItem item)
-        {
-            readOnly = item.readOnly; AutoHeight = item.AutoHeight; NullText = item.NullText; BorderStyle = item.BorderStyle;
-            DisplayFormat.Assign(item.DisplayFormat); EditFormat.Assign(item.EditFormat); Appearance.Assign(item.Appearance);
-        }
         // The text a grid cell or a standalone editor shows for a value.
         public virtual string GetDisplayText(object editValue)
         {
             string text = editValue == null || editValue is DBNull ? NullText : DisplayFormat.GetDisplayText(editValue);
-            if (CustomDisplayText != null) { var a = new CustomDisplayTextEventArgs(editValue, text); CustomDisplayText(this, a); text = a.DisplayText; }
             return text;
         }
         public string GetDisplayText(FormatInfo format, object editValue) => format != null && editValue != null ? format.GetDisplayText(editValue) : GetDisplayText(editValue);
@@ -90,14 +80,6 @@ namespace DevExpress.XtraEditors.Repository
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
         public BaseEdit CreateInplaceEditor() => CreateBoundEditor();
     }
-
-    public class ConvertEditValueEventArgs : EventArgs
-    {
-        public ConvertEditValueEventArgs(object value) { Value = value; }
-        public object Value { get; set; }
-        public bool Handled { get; set; }
-    }
-    public delegate void ConvertEditValueEventHandler(object sender, ConvertEditValueEventArgs e);
 
     public class RepositoryItemCollection : List<RepositoryItem>
     {
@@ -123,11 +105,6 @@ namespace DevExpress.XtraEditors.Repository
         public int EditValueChangedDelay { get; set; }
         public HorzAlignment TextAlignment { get; set; }
         public override BaseEdit CreateEditor() => new TextEdit();
-        public override void Assign(RepositoryItem item)
-        {
-            base.Assign(item);
-            if (item is RepositoryItemTextEdit t) { Mask.Assign(t.Mask); maxLength = t.maxLength; CharacterCasing = t.CharacterCasing; PasswordChar = t.PasswordChar; }
-        }
         public override string GetDisplayText(object editValue)
         {
             if (DisplayFormat.FormatType == FormatType.None && Mask.MaskType == MaskType.Numeric && !string.IsNullOrEmpty(Mask.EditMask) && IsNumber(editValue))
@@ -142,11 +119,10 @@ namespace DevExpress.XtraEditors.Repository
         TextEditStyles style;
         public RepositoryItemButtonEdit() { Buttons.Changed = Changed; Buttons.Add(new EditorButton()); }
         public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
+        public event ButtonPressedEventHandler ButtonClick;
         public TextEditStyles TextEditStyle { get => style; set { style = value; Changed(); } }
         public BorderStyles ButtonsStyle { get; set; }
-        public event ButtonPressedEventHandler ButtonClick, ButtonPressed;
         internal void RaiseButtonClick(object s, ButtonPressedEventArgs e) => ButtonClick?.Invoke(s, e);
-        internal void RaiseButtonPressed(object s, ButtonPressedEventArgs e) => ButtonPressed?.Invoke(s, e);
         public override BaseEdit CreateEditor() => new ButtonEdit();
     }
 
@@ -164,15 +140,14 @@ namespace DevExpress.XtraEditors.Repository
         public Size PopupFormMinSize { get; set; }
         public PopupBorderStyles PopupBorderStyle { get; set; }
         public AppearanceObject AppearanceDropDown { get; } = new AppearanceObject();
+        public event CancelEventHandler QueryPopUp;
         public bool SuppressMouseEventOnOuterMouseClick { get; set; }
         public bool CloseOnLostFocus { get; set; } = true;
         public PopupWidthMode PopupWidthMode { get; set; }
-        public event CancelEventHandler QueryPopUp, QueryCloseUp;
         public event EventHandler Popup;
         public event CloseUpEventHandler CloseUp;
         public event ClosedEventHandler Closed;
         internal void RaiseQueryPopUp(object s, CancelEventArgs e) => QueryPopUp?.Invoke(s, e);
-        internal void RaiseQueryCloseUp(object s, CancelEventArgs e) => QueryCloseUp?.Invoke(s, e);
         internal void RaisePopup(object s) => Popup?.Invoke(s, EventArgs.Empty);
         internal void RaiseCloseUp(object s, CloseUpEventArgs e) => CloseUp?.Invoke(s, e);
         internal void RaiseClosed(object s, ClosedEventArgs e) => Closed?.Invoke(s, e);
@@ -194,17 +169,6 @@ namespace DevExpress.XtraEditors.Repository
         public override BaseEdit CreateEditor() => new ComboBoxEdit();
     }
 
-    public class RepositoryItemImageComboBox : RepositoryItemComboBox
-    {
-        public override ComboBoxItemCollection Items => items;
-        readonly ImageComboBoxItemCollection items = new ImageComboBoxItemCollection();
-        public RepositoryItemImageComboBox() { items.Changed = Changed; }
-        public object SmallImages { get; set; }
-        public object LargeImages { get; set; }
-        public override string GetDisplayText(object editValue) => items.GetItem(editValue)?.Description ?? base.GetDisplayText(editValue);
-        public override BaseEdit CreateEditor() => new ImageComboBoxEdit();
-    }
-
     public class RepositoryItemLookUpEditBase : RepositoryItemPopupBase
     {
         object dataSource; string valueMember = "", displayMember = "";
@@ -219,7 +183,6 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowFooter { get; set; } = true;
         public bool CaseSensitiveSearch { get; set; }
         public new DefaultBoolean AllowNullInput { get; set; }
-        public event ProcessNewValueEventHandler ProcessNewValue;
         internal IList Rows() => dataSource == null ? new object[0] : ListBindingHelper.GetList(dataSource, null) as IList ?? new object[0];
         internal static object Field(object row, string member)
         {
@@ -229,21 +192,13 @@ namespace DevExpress.XtraEditors.Repository
             if (row is DataRow r) return r.Table.Columns.Contains(member) ? r[member] : null;
             return TypeDescriptor.GetProperties(row).Find(member, true)?.GetValue(row);
         }
-        public object GetDataSourceRowByKeyValue(object keyValue) => Rows().Cast<object>().FirstOrDefault(r => ValueCompare.Same(Field(r, ValueMember), keyValue));
-        public object GetDataSourceRowByDisplayValue(object displayValue) => Rows().Cast<object>().FirstOrDefault(r => ValueCompare.Same(Field(r, DisplayMember), displayValue));
-        public object GetDisplayValueByKeyValue(object keyValue) { var r = GetDataSourceRowByKeyValue(keyValue); return r == null ? null : Field(r, DisplayMember); }
-        public object GetKeyValueByDisplayValue(object displayValue) { var r = GetDataSourceRowByDisplayValue(displayValue); return r == null ? null : Field(r, ValueMember); }
-        public object GetKeyValueByDisplayText(string displayText) => GetKeyValueByDisplayValue(displayText);
-        public object GetDataSourceValue(string fieldName, int rowIndex) { var l = Rows(); return rowIndex >= 0 && rowIndex < l.Count ? Field(l[rowIndex], fieldName) : null; }
-        public object GetDataSourceValue(object column, int rowIndex) => GetDataSourceValue(column is LookUpColumnInfo c ? c.FieldName : Convert.ToString(column), rowIndex);
-        public int GetDataSourceRowIndex(string fieldName, object value) { var l = Rows(); for (int i = 0; i < l.Count; i++) if (ValueCompare.Same(Field(l[i], fieldName), value)) return i; return -1; }
+        internal object GetDataSourceRowByKeyValue(object keyValue) => Rows().Cast<object>().FirstOrDefault(r => ValueCompare.Same(Field(r, ValueMember), keyValue));
         public override string GetDisplayText(object editValue)
         {
             if (editValue == null || editValue is DBNull) return base.GetDisplayText(editValue);
             var r = GetDataSourceRowByKeyValue(editValue);
             return r == null ? base.GetDisplayText(null) : Convert.ToString(Field(r, DisplayMember));
         }
-        internal bool RaiseProcessNewValue(object s, ProcessNewValueEventArgs e) { ProcessNewValue?.Invoke(s, e); return e.Handled; }
         public void ForceInitialize() { }
     }
 
@@ -253,8 +208,6 @@ namespace DevExpress.XtraEditors.Repository
         public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
         public int AutoSearchColumnIndex { get; set; }
         public int SortColumnIndex { get; set; }
-        public SearchMode SearchMode { get; set; }
-        public HeaderClickMode HeaderClickMode { get; set; }
         public bool ShowLines { get; set; } = true;
         public bool HighlightedItemStyle { get; set; }
         public DefaultBoolean AllowDropDownWhenReadOnly { get; set; }
@@ -351,16 +304,6 @@ namespace DevExpress.XtraEditors.Repository
             return i >= 0 ? Items[i].Description : base.GetDisplayText(editValue);
         }
         public override BaseEdit CreateEditor() => new RadioGroup();
-    }
-
-    public class RepositoryItemSpinEdit : RepositoryItemButtonEdit
-    {
-        public RepositoryItemSpinEdit() { Buttons.Clear(); Buttons.Add(new EditorButton(ButtonPredefines.SpinUp)); }
-        public decimal MinValue { get; set; }
-        public decimal MaxValue { get; set; }
-        public decimal Increment { get; set; } = 1;
-        public bool IsFloatValue { get; set; } = true;
-        public override BaseEdit CreateEditor() => new SpinEdit();
     }
 
     public class RepositoryItemCalcEdit : RepositoryItemPopupBase
@@ -469,9 +412,7 @@ namespace DevExpress.XtraEditors.Repository
         public PopupContainerControl PopupControl { get; set; }
         public bool PopupSizeable2 { get; set; }
         public event QueryResultValueEventHandler QueryResultValue;
-        public event QueryDisplayTextEventHandler QueryDisplayText;
         internal object RaiseQueryResultValue(object s, object v) { var a = new QueryResultValueEventArgs { Value = v }; QueryResultValue?.Invoke(s, a); return a.Value; }
-        internal string RaiseQueryDisplayText(object s, object v, string t) { var a = new QueryDisplayTextEventArgs(v, t); QueryDisplayText?.Invoke(s, a); return a.DisplayText; }
         public override BaseEdit CreateEditor() => new PopupContainerEdit();
     }
 }
