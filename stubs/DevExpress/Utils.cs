@@ -149,8 +149,10 @@ namespace DevExpress.Utils
     }
 
     public class ImageCollectionStreamer { }
-    public class ImageCollection : Component
+    public class ImageCollection : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public ImageCollection() { }
         public ImageCollection(IContainer c) { c?.Add(this); }
         public ImageList.ImageCollection Images => list.Images;
@@ -180,8 +182,10 @@ namespace DevExpress.Utils.Controls
 
 namespace DevExpress.Utils.Behaviors
 {
-    public class BehaviorManager : Component
+    public class BehaviorManager : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public BehaviorManager() { }
         public BehaviorManager(IContainer c) { c?.Add(this); }
     }
