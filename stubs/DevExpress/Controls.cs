@@ -177,7 +177,6 @@ namespace DevExpress.XtraEditors.Controls
         public CheckedListBoxItem Add(object value, string description) { var i = new CheckedListBoxItem(value, description); base.Add(i); return i; }
         public CheckedListBoxItem Add(object value, string description, CheckState state, bool enabled) { var i = new CheckedListBoxItem(value, description, state, enabled); base.Add(i); return i; }
         public List<object> GetCheckedValues() => this.Where(i => i.CheckState == CheckState.Checked).Select(i => i.Value).ToList();
-        public CheckedListBoxItem this[object value] => this.FirstOrDefault(i => ValueCompare.Same(i.Value, value));
     }
 
     public class LookUpColumnInfo
@@ -205,7 +204,6 @@ namespace DevExpress.XtraEditors.Controls
     }
     public class LookUpColumnInfoCollection : NotifyingCollection<LookUpColumnInfo>
     {
-        public LookUpColumnInfo this[string fieldName] => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
         public LookUpColumnInfo Add(string fieldName, string caption) { var c = new LookUpColumnInfo(fieldName, caption); Add(c); return c; }
         public int VisibleCount => this.Count(c => c.Visible);
     }

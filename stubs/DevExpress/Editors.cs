@@ -433,7 +433,9 @@ namespace DevExpress.XtraEditors
             var c = CreatePopupControl();
             if (c == null) return;
             drop = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
-            var host = new ToolStripControlHost(c) { AutoSize = false, Size = c.Size, Margin = Padding.Empty, Padding = Padding.Empty };
+            var fs = Properties.PopupFormSize;
+            var size = new Size(Math.Max(Math.Max(c.Width, c.MinimumSize.Width), Math.Max(fs.Width, Width)), Math.Max(Math.Max(c.Height, c.MinimumSize.Height), Math.Max(fs.Height, 60)));
+            var host = new ToolStripControlHost(c) { AutoSize = false, Size = size, Margin = Padding.Empty, Padding = Padding.Empty };
             drop.Items.Add(host);
             drop.Closed += (s, e) => FinishPopup(c, e.CloseReason != ToolStripDropDownCloseReason.Keyboard);
             Popup?.Invoke(this, EventArgs.Empty); Properties.RaisePopup(this);
@@ -558,15 +560,21 @@ namespace DevExpress.XtraEditors
         {
             var p = Properties;
             var list = new CheckedListBox { CheckOnClick = true, IntegralHeight = false, Width = Math.Max(Width, 150), RightToLeft = RightToLeft };
-            bool all = p.SelectAllItemVisible && p.Items.Count > 0;
-            if (all) list.Items.Add(p.SelectAllItemCaption, p.Items.All(i => i.CheckState == CheckState.Checked));
-            foreach (var i in p.Items) list.Items.Add(i, i.CheckState == CheckState.Checked);
+            int off = p.SelectAllItemVisible && p.Items.Count > 0 ? 1 : 0;
+            var state = new bool[p.Items.Count];
+            for (int k = 0; k < state.Length; k++) state[k] = p.Items[k].CheckState == CheckState.Checked;
+            if (off == 1) list.Items.Add(p.SelectAllItemCaption, state.All(x => x));
+            for (int k = 0; k < state.Length; k++) list.Items.Add(p.Items[k], state[k]);
             list.Height = Math.Min(list.Items.Count, Math.Max(p.DropDownRows, 7)) * list.ItemHeight + 8;
+            list.Tag = state;
             bool busy = false;
             list.ItemCheck += (s, e) =>
             {
-                if (busy) return; busy = true;
-                if (all && e.Index == 0) for (int k = 1; k < list.Items.Count; k++) list.SetItemChecked(k, e.NewValue == CheckState.Checked);
+                bool on = e.NewValue == CheckState.Checked;
+                if (e.Index >= off) state[e.Index - off] = on;
+                if (busy || off == 0 || e.Index != 0) return;
+                busy = true;
+                for (int k = 1; k < list.Items.Count; k++) list.SetItemChecked(k, on);
                 busy = false;
             };
             return list;
@@ -574,9 +582,8 @@ namespace DevExpress.XtraEditors
         public event QueryResultValueEventHandler QueryResultValue;
         protected override object PopupValue(Control popup)
         {
-            var list = (CheckedListBox)popup;
-            int off = list.Items.Count > Properties.Items.Count ? 1 : 0;
-            for (int k = 0; k < Properties.Items.Count; k++) Properties.Items[k].CheckState = list.GetItemCheckState(k + off);
+            var state = (bool[])popup.Tag;
+            for (int k = 0; k < state.Length && k < Properties.Items.Count; k++) Properties.Items[k].Checked = state[k];
             var a = new QueryResultValueEventArgs { Value = Properties.JoinChecked(false) };
             QueryResultValue?.Invoke(this, a);
             return a.Value;
