@@ -27,9 +27,7 @@ namespace DevExpress.XtraEditors.Controls
         public int ImageIndex { get; set; } = -1;
         public object Images { get; set; }
         public ImageLocation Location { get; set; }
-        public object SvgImage { get; set; }
         public Size SvgImageSize { get; set; }
-        public ImageAlignToText ImageToTextAlignment { get; set; }
     }
 
     public class EditorButton
@@ -69,7 +67,6 @@ namespace DevExpress.XtraEditors.Controls
     {
         internal Action Changed;
         public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
-        public int VisibleCount => this.Count(b => b.Visible);
         protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); Renumber(); }
         protected override void RemoveItem(int index) { base.RemoveItem(index); Renumber(); }
         protected override void ClearItems() { base.ClearItems(); Changed?.Invoke(); }
@@ -205,7 +202,6 @@ namespace DevExpress.XtraEditors.Controls
     public class LookUpColumnInfoCollection : NotifyingCollection<LookUpColumnInfo>
     {
         public LookUpColumnInfo Add(string fieldName, string caption) { var c = new LookUpColumnInfo(fieldName, caption); Add(c); return c; }
-        public int VisibleCount => this.Count(c => c.Visible);
     }
 
     public class Localizer
@@ -240,13 +236,7 @@ namespace DevExpress.XtraEditors.Mask
     {
         public MaskType MaskType { get; set; }
         public string EditMask { get; set; } = "";
-        public bool UseMaskAsDisplayFormat { get; set; }
-        public char PlaceHolder { get; set; } = '_';
-        public bool SaveLiteral { get; set; } = true;
-        public bool IgnoreMaskBlank { get; set; } = true;
-        public bool ShowPlaceHolders { get; set; } = true;
         public bool BeepOnError { get; set; }
-        public AutoCompleteType AutoComplete { get; set; }
         public System.Globalization.CultureInfo Culture { get; set; }
     }
 }

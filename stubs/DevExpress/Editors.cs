@@ -31,11 +31,7 @@ namespace DevExpress.XtraEditors
         public XtraForm() { }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public bool AllowFormSkin { get; set; }
-        public bool AllowMdiBar { get; set; }
         public bool ShowMdiChildCaptionInParentTitle { get; set; }
-        public FormShowMode FormShowMode { get; set; }
-        public ImageOptionsForm IconOptions { get; } = new ImageOptionsForm();
     }
     public enum FormShowMode { Default, AfterInitialization }
     public class ImageOptionsForm { public Image Image { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; }
@@ -46,9 +42,6 @@ namespace DevExpress.XtraEditors
         public int ImageIndex { get; set; } = -1;
         public object ImageList { get; set; }
         public ImageLocation Location { get; set; }
-        public ImageAlignToText ImageToTextAlignment { get; set; }
-        public int ImageToTextIndent { get; set; }
-        public object SvgImage { get; set; }
         public Size SvgImageSize { get; set; }
     }
 
@@ -56,8 +49,6 @@ namespace DevExpress.XtraEditors
     {
         public SimpleButton() { }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
-        public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
@@ -66,7 +57,6 @@ namespace DevExpress.XtraEditors
         public ImageLocation ImageLocation { get; set; }
         public BorderStyles ButtonStyle { get; set; }
         public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
-        public bool AllowHtmlDraw { get; set; }
         public DefaultBoolean AllowGlyphSkinning { get; set; }
         public bool ShowFocusRectangle { get; set; }
         public SuperToolTip SuperTip { get; set; }
@@ -87,22 +77,15 @@ namespace DevExpress.XtraEditors
         public LabelControl() { AutoSize = true; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
-        public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
         public LabelAutoSizeMode AutoSizeMode { get => mode; set { mode = value; AutoSize = value != LabelAutoSizeMode.None; } }
         LabelAutoSizeMode mode;
-        public bool AllowHtmlString { get; set; }
-        public bool LineVisible { get; set; }
-        public LabelLineOrientation LineOrientation { get; set; }
         public Color LineColor { get; set; }
-        public ImageAlignToText ImageAlignToText { get; set; }
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public SuperToolTip SuperTip { get; set; }
         public string ToolTip { get; set; }
         public ToolTipController ToolTipController { get; set; }
         public new BorderStyles BorderStyle { get; set; }
-        public bool ShowLineShadow { get; set; }
     }
 
     public class GroupControl : GroupBox, ISupportInitialize
@@ -111,12 +94,9 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public bool ShowCaption { get; set; } = true;
-        public Locations CaptionLocation { get; set; }
-        public ImageLocation CaptionImageLocation { get; set; }
         public new BorderStyles BorderStyle { get; set; }
         public GroupCaptionImageOptions CaptionImageOptions { get; } = new GroupCaptionImageOptions();
         public bool UseDisabledStatePainter { get; set; } = true;
-        public Image CaptionImage { get; set; }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -124,7 +104,6 @@ namespace DevExpress.XtraEditors
 
     public class SplitContainerControl : SplitContainer
     {
-        public SplitContainerControl() { Orientation = Orientation.Horizontal; }
         public bool Horizontal { get => Orientation == Orientation.Vertical; set => Orientation = value ? Orientation.Vertical : Orientation.Horizontal; }
         public int SplitterPosition
         {
@@ -161,7 +140,6 @@ namespace DevExpress.XtraEditors
         public void EndInit() { }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public bool HotTrackItems { get; set; }
         public HighlightStyle HighlightedItemStyle { get; set; }
         public bool IncrementalSearch { get; set; }
     }
@@ -263,7 +241,6 @@ namespace DevExpress.XtraEditors
         public string ErrorText { get => errorText; set { errorText = value; ErrorTip.SetToolTip(this, value); } }
         string errorText;
         static readonly ToolTip ErrorTip = new ToolTip();
-        public Image ErrorImage { get; set; }
         public ErrorIconAlignment ErrorIconAlignment { get; set; }
         public string ToolTip { get; set; }
         public string ToolTipTitle { get; set; }
@@ -274,8 +251,6 @@ namespace DevExpress.XtraEditors
         public bool AutoSizeInLayoutControl { get; set; }
         public BorderStyles BorderStyle { get; set; }
         public DefaultBoolean AllowHtmlTextInToolTip { get; set; }
-        public bool InplaceType { get; set; }
-        public bool IsEditorActive => Focused;
         public virtual void SelectAll() { if (Inner is TextBoxBase t) t.SelectAll(); else if (Inner is ComboBox c) c.SelectAll(); }
         public virtual void Reset() => EditValue = null;
         public void RefreshEditValue() => Show();
@@ -331,7 +306,6 @@ namespace DevExpress.XtraEditors
                 Box.MaxLength = Properties.MaxLength > 0 ? Properties.MaxLength : m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask) ? m.EditMask.Replace("\\", "").Length : 32767;
                 Box.CharacterCasing = Properties.CharacterCasing;
                 Box.PasswordChar = Properties.PasswordChar;
-                Box.UseSystemPasswordChar = Properties.UseSystemPasswordChar;
             }
             base.OnPropertiesChanged();
         }
@@ -693,7 +667,7 @@ namespace DevExpress.XtraEditors
         }
         protected internal override void OnPropertiesChanged()
         {
-            Check.Text = Properties.Caption; Check.ThreeState = Properties.AllowGrayed; Check.AutoCheck = !Properties.ReadOnly;
+            Check.Text = Properties.Caption; Check.AutoCheck = !Properties.ReadOnly;
             Check.Appearance = Properties.CheckStyle == CheckStyles.Radio ? Appearance.Normal : Appearance.Normal;
             base.OnPropertiesChanged();
         }
@@ -803,7 +777,6 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public void SetError(Control c, string text, ErrorType type) => provider.SetError(c, text);
         public string GetError(Control c) => provider.GetError(c);
         public void ClearErrors() => provider.Clear();
-        public bool HasErrors { get; private set; }
     }
 }
 

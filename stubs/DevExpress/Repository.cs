@@ -26,7 +26,6 @@ namespace DevExpress.XtraEditors.Repository
         public bool AutoHeight { get; set; } = true;
         public bool ReadOnly { get => readOnly; set { readOnly = value; Changed(); } }
         public bool Enabled { get; set; } = true;
-        public bool AllowFocused { get; set; } = true;
         public BorderStyles BorderStyle { get; set; }
         public string NullText { get; set; } = "";
         public string AccessibleName { get; set; }
@@ -41,7 +40,6 @@ namespace DevExpress.XtraEditors.Repository
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public FormatInfo EditFormat { get; } = new FormatInfo();
-        public virtual string EditorTypeName => GetType().Name.Replace("RepositoryItem", "");
         public BaseEdit OwnerEdit => Owner;
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
@@ -94,15 +92,12 @@ namespace DevExpress.XtraEditors.Repository
         public int MaxLength { get => maxLength; set { maxLength = value; Changed(); } }
         public CharacterCasing CharacterCasing { get; set; }
         public char PasswordChar { get; set; }
-        public bool UseSystemPasswordChar { get; set; }
         public bool HideSelection { get; set; } = true;
         public string NullValuePrompt { get; set; }
         public bool NullValuePromptShowForEmptyValue { get; set; }
         public bool ValidateOnEnterKey { get; set; }
-        public bool ShowNullValuePromptWhenFocused { get; set; }
         public DefaultBoolean AllowNullInput { get; set; }
         public EditValueChangedFiringMode EditValueChangedFiringMode { get; set; }
-        public int EditValueChangedDelay { get; set; }
         public HorzAlignment TextAlignment { get; set; }
         public override BaseEdit CreateEditor() => new TextEdit();
         public override string GetDisplayText(object editValue)
@@ -130,10 +125,7 @@ namespace DevExpress.XtraEditors.Repository
     {
         public RepositoryItemPopupBase() { Buttons.Clear(); Buttons.Add(new EditorButton(ButtonPredefines.Combo)); }
         public bool ShowPopupCloseButton { get; set; } = true;
-        public bool PopupSizeable { get; set; } = true;
         public bool CloseOnOuterMouseClick { get; set; } = true;
-        public bool ShowDropDown { get; set; } = true;
-        public bool ImmediatePopup { get; set; }
         public bool ShowPopupShadow { get; set; }
         public KeyShortcut CloseUpKey { get; set; } = KeyShortcut.Empty;
         public Size PopupFormSize { get; set; }
@@ -158,12 +150,7 @@ namespace DevExpress.XtraEditors.Repository
         public RepositoryItemComboBox() { Items.Changed = Changed; }
         public virtual ComboBoxItemCollection Items { get; } = new ComboBoxItemCollection();
         public int DropDownRows { get; set; } = 7;
-        public int DropDownItemHeight { get; set; }
         public bool Sorted { get; set; }
-        public bool CycleOnDblClick { get; set; } = true;
-        public bool UseCtrlScroll { get; set; }
-        public bool AutoComplete { get; set; } = true;
-        public bool CaseSensitiveSearch { get; set; }
         public event EventHandler SelectedIndexChanged, SelectedValueChanged;
         internal void RaiseSelectedIndexChanged(object s) { SelectedIndexChanged?.Invoke(s, EventArgs.Empty); SelectedValueChanged?.Invoke(s, EventArgs.Empty); }
         public override BaseEdit CreateEditor() => new ComboBoxEdit();
@@ -176,12 +163,9 @@ namespace DevExpress.XtraEditors.Repository
         public string ValueMember { get => valueMember; set { valueMember = value ?? ""; Changed(); } }
         public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; Changed(); } }
         public string KeyMember { get; set; } = "";
-        public int PopupWidth { get; set; }
         public int DropDownRows { get; set; } = 7;
         public BestFitMode BestFitMode { get; set; }
-        public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
-        public bool CaseSensitiveSearch { get; set; }
         public new DefaultBoolean AllowNullInput { get; set; }
         internal IList Rows() => dataSource == null ? new object[0] : ListBindingHelper.GetList(dataSource, null) as IList ?? new object[0];
         internal static object Field(object row, string member)
@@ -206,11 +190,8 @@ namespace DevExpress.XtraEditors.Repository
     {
         public RepositoryItemLookUpEdit() { Columns.Changed = Changed; }
         public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
-        public int AutoSearchColumnIndex { get; set; }
-        public int SortColumnIndex { get; set; }
         public bool ShowLines { get; set; } = true;
         public bool HighlightedItemStyle { get; set; }
-        public DefaultBoolean AllowDropDownWhenReadOnly { get; set; }
         public void PopulateColumns()
         {
             Columns.BeginUpdate(); Columns.Clear();
@@ -227,10 +208,6 @@ namespace DevExpress.XtraEditors.Repository
         public object View { get; set; }
         public object PopupView { get => View; set => View = value; }
         public GridLookUpViewType ViewType { get; set; }
-        public GridLookUpViewType PopupViewType { get; set; }
-        public int PopupFilterMode { get; set; }
-        public bool AutoComplete { get; set; }
-        public bool ShowAddNewButton { get; set; }
         public void PopulateViewColumns() { }
         public override BaseEdit CreateEditor() => new GridLookUpEdit();
     }
@@ -238,7 +215,6 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItemSearchLookUpEdit : RepositoryItemGridLookUpEdit
     {
         public bool ShowClearButton { get; set; } = true;
-        public string FindModeText { get; set; }
         public override BaseEdit CreateEditor() => new SearchLookUpEdit();
     }
 
@@ -250,15 +226,8 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueChecked { get; set; } = true;
         public object ValueUnchecked { get; set; } = false;
         public object ValueGrayed { get; set; }
-        public bool AllowGrayed { get; set; }
         public StyleIndeterminate NullStyle { get; set; }
         public CheckStyles CheckStyle { get; set; }
-        public Image PictureChecked { get; set; }
-        public Image PictureUnchecked { get; set; }
-        public Image PictureGrayed { get; set; }
-        public int RadioGroupIndex { get; set; } = -1;
-        public bool FullFocusRect { get; set; }
-        public CheckBoxOptions CheckBoxOptions { get; } = new CheckBoxOptions();
         public ImageOptionsCheck ImageOptions { get; } = new ImageOptionsCheck();
         public event EventHandler CheckedChanged, CheckStateChanged;
         internal void RaiseCheckedChanged(object s) { CheckedChanged?.Invoke(s, EventArgs.Empty); CheckStateChanged?.Invoke(s, EventArgs.Empty); }
@@ -293,9 +262,6 @@ namespace DevExpress.XtraEditors.Repository
         public RadioGroupItemCollection Items { get; } = new RadioGroupItemCollection();
         public int Columns { get => columns; set { columns = value; Changed(); } }
         public RadioGroupItemsLayout ItemsLayout { get => layout; set { layout = value; Changed(); } }
-        public bool EnableFocusRect { get; set; }
-        public HorzAlignment ItemHorzAlignment { get; set; }
-        public VertAlignment ItemVertAlignment { get; set; }
         public event EventHandler SelectedIndexChanged;
         internal void RaiseSelectedIndexChanged(object s) => SelectedIndexChanged?.Invoke(s, EventArgs.Empty);
         public override string GetDisplayText(object editValue)
@@ -321,13 +287,8 @@ namespace DevExpress.XtraEditors.Repository
         RepositoryItemDateEdit(int inner) { }
         public DateTime MinValue { get; set; }
         public DateTime MaxValue { get; set; }
-        public DefaultBoolean VistaDisplayMode { get; set; }
         public DefaultBoolean ShowWeekNumbers { get; set; }
         public bool AllowWeekNumbers { get; set; }
-        public bool ShowToday { get; set; } = true;
-        public bool ShowClear { get; set; } = true;
-        public DefaultBoolean VistaEditTime { get; set; }
-        public int CalendarView { get; set; }
         public override BaseEdit CreateEditor() => new DateEdit();
     }
 
@@ -337,14 +298,12 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean WordWrap { get; set; }
         public bool AcceptsReturn { get; set; } = true;
         public bool AcceptsTab { get; set; }
-        public int LinesCount { get; set; }
         public override BaseEdit CreateEditor() => new MemoEdit();
     }
 
     public class RepositoryItemMemoExEdit : RepositoryItemPopupBase
     {
         public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
-        public bool ShowIcon { get; set; } = true;
         public bool WordWrap { get; set; } = true;
         public override BaseEdit CreateEditor() => new MemoExEdit();
     }
@@ -353,12 +312,6 @@ namespace DevExpress.XtraEditors.Repository
     {
         PictureSizeMode sizeMode;
         public PictureSizeMode SizeMode { get => sizeMode; set { sizeMode = value; Changed(); } }
-        public ContentAlignment PictureAlignment { get; set; } = ContentAlignment.MiddleCenter;
-        public bool ShowMenu { get; set; } = true;
-        public bool ShowZoomSubMenu { get; set; }
-        public bool ShowCameraMenuItem { get; set; }
-        public int PictureStoreMode { get; set; }
-        public int ZoomPercent { get; set; } = 100;
         public override string GetDisplayText(object editValue) => "";
         public override BaseEdit CreateEditor() => new PictureEdit();
     }
@@ -375,14 +328,11 @@ namespace DevExpress.XtraEditors.Repository
         public bool SelectAllItemVisible { get; set; } = true;
         public char SeparatorChar { get; set; } = ',';
         public bool AllowMultiSelect { get; set; }
-        public bool ShowButtons { get; set; } = true;
-        public bool ShowAllItemCaption { get; set; }
         public int DropDownRows { get; set; } = 7;
         public bool IncrementalSearch { get; set; }
         public bool ShowToolTipForTrimmedText { get; set; }
         public bool ItemAutoHeight { get; set; }
         public DefaultBoolean ForceUpdateEditValue { get; set; }
-        public DefaultBoolean ShowToolTipForTrimmedTextSet { get; set; }
         public CheckedListBoxItemCollection GetItems() => Items;
         void FillFromSource()
         {
@@ -410,7 +360,6 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItemPopupContainerEdit : RepositoryItemPopupBase
     {
         public PopupContainerControl PopupControl { get; set; }
-        public bool PopupSizeable2 { get; set; }
         public event QueryResultValueEventHandler QueryResultValue;
         internal object RaiseQueryResultValue(object s, object v) { var a = new QueryResultValueEventArgs { Value = v }; QueryResultValue?.Invoke(s, a); return a.Value; }
         public override BaseEdit CreateEditor() => new PopupContainerEdit();

@@ -26,8 +26,6 @@ namespace DevExpress.Utils
         public HorzAlignment HAlignment { get; set; }
         public VertAlignment VAlignment { get; set; }
         public WordWrap WordWrap { get; set; }
-        public Trimming Trimming { get; set; }
-        public HKeyPrefix HotkeyPrefix { get; set; }
         internal StringFormat GetStringFormat()
         {
             var f = new StringFormat();
@@ -59,7 +57,6 @@ namespace DevExpress.Utils
         public Color BorderColor { get; set; }
         public Font Font { get => font ?? DefaultFont; set => font = value; }
         public Image Image { get; set; }
-        public System.Drawing.Drawing2D.LinearGradientMode GradientMode { get; set; }
         public AppearanceOptions Options { get; } = new AppearanceOptions();
         public TextOptions TextOptions { get; } = new TextOptions();
         public string Name { get; set; }
@@ -117,8 +114,6 @@ namespace DevExpress.Utils
     public class SuperToolTip
     {
         public ToolTipItemCollection Items { get; } = new ToolTipItemCollection();
-        public int MaxWidth { get; set; }
-        public bool FixedTooltipWidth { get; set; }
         public bool AllowHtmlText { get; set; }
         public override string ToString() => string.Join(Environment.NewLine, Items.ConvertAll(i => (i as ToolTipItem)?.Text ?? ""));
     }
@@ -204,12 +199,7 @@ namespace DevExpress.Data
         public object FieldValue { get; set; }
         public object Item { get; set; }
         public int RowHandle { get; set; }
-        public int GroupRowHandle { get; set; }
-        public int GroupLevel { get; set; }
-        public bool TotalValueReady { get; set; }
         public bool IsTotalSummary { get; set; }
-        public bool IsGroupSummary { get; set; }
-        public object Row { get; set; }
         public Func<string, object> RowValue;
         public object GetValue(string fieldName) => RowValue?.Invoke(fieldName);
     }
@@ -230,10 +220,6 @@ namespace DevExpress.LookAndFeel
         public string SkinName { get; set; } = "";
         public bool UseDefaultLookAndFeel { get; set; } = true;
         public bool UseWindowsXPTheme { get; set; }
-        public Color SkinMaskColor { get; set; }
-        public Color SkinMaskColor2 { get; set; }
-        public string ActiveSkinName => SkinName;
-        public LookAndFeelStyle ActiveStyle => Style;
         public void SetSkinStyle(string skin) => SkinName = skin;
         public void SetDefaultStyle() { Style = LookAndFeelStyle.Skin; SkinName = ""; }
         public void SetFlatStyle() => Style = LookAndFeelStyle.Flat;
@@ -245,6 +231,5 @@ namespace DevExpress.LookAndFeel
         public DefaultLookAndFeel() { }
         public DefaultLookAndFeel(IContainer c) { c?.Add(this); }
         public UserLookAndFeel LookAndFeel => UserLookAndFeel.Default;
-        public bool EnableBonusSkins { get; set; }
     }
 }
