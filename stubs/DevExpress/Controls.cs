@@ -80,13 +80,6 @@ namespace DevExpress.XtraEditors.Controls
     }
     public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
 
-    public class ChangingEventArgs : CancelEventArgs
-    {
-        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
-        public object OldValue { get; }
-        public object NewValue { get; set; }
-    }
-    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
 
     public class CloseUpEventArgs : EventArgs
     {
@@ -134,7 +127,7 @@ namespace DevExpress.XtraEditors.Controls
 
     public class RadioGroupItemCollection : NotifyingCollection<RadioGroupItem>
     {
-        public int GetItemIndexByValue(object value) { for (int i = 0; i < Count; i++) if (ValueCompare.Same(this[i].Value, value)) return i; return -1; }
+        internal int GetItemIndexByValue(object value) { for (int i = 0; i < Count; i++) if (ValueCompare.Same(this[i].Value, value)) return i; return -1; }
         public RadioGroupItem Add(object value, string description) { var r = new RadioGroupItem(value, description); Add(r); return r; }
     }
 

@@ -160,9 +160,7 @@ namespace DevExpress.XtraEditors
             ItemCheck += (s, e) => { if (e.Index < c.Count) c[e.Index].CheckState = e.NewValue; };
             return c;
         }
-        public List<object> CheckedValues() => Items.GetCheckedValues();
         public void CheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemChecked(i, true); }
-        public void UnCheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemChecked(i, false); }
     }
 
     // ---------------------------------------------------------------- value editors
@@ -214,11 +212,8 @@ namespace DevExpress.XtraEditors
         internal void SetEditValue(object value, bool show)
         {
             if (Equals(editValue, value)) { if (show) Show(); return; }
-            var ch = new ChangingEventArgs(editValue, value);
-            OnEditValueChanging(ch);
-            if (ch.Cancel) { Show(); return; }
-            editValue = ch.NewValue;
-            if (show || !Equals(ch.NewValue, value)) Show();
+            editValue = value;
+            if (show) Show();
             OnEditValueChanged();
         }
         void Show() { showing = true; try { ShowValue(); } finally { showing = false; } }
@@ -227,10 +222,8 @@ namespace DevExpress.XtraEditors
         // The hosted control took a new value from the user.
         protected void UserChanged(object value) { if (!showing) SetEditValue(value, false); }
         protected bool Showing => showing;
-        protected virtual void OnEditValueChanging(ChangingEventArgs e) { EditValueChanging?.Invoke(this, e); props.RaiseEditValueChanging(this, e); }
         protected virtual void OnEditValueChanged() { EditValueChanged?.Invoke(this, EventArgs.Empty); props.RaiseEditValueChanged(this, EventArgs.Empty); }
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
         // Settings (Properties) changed: show them.
         bool applied;
         protected internal virtual void OnPropertiesChanged() { applied = true; if (Inner is TextBoxBase t) t.ReadOnly = props.ReadOnly; Show(); }
@@ -254,7 +247,6 @@ namespace DevExpress.XtraEditors
         public virtual void SelectAll() { if (Inner is TextBoxBase t) t.SelectAll(); else if (Inner is ComboBox c) c.SelectAll(); }
         public virtual void Reset() => EditValue = null;
         public void RefreshEditValue() => Show();
-        public void SendKey(object message, KeyPressEventArgs e) { }
         public void BeginInit() { }
         public void EndInit() => Show();
         protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) props.RaiseKeyDown(this, e); }
@@ -267,7 +259,6 @@ namespace DevExpress.XtraEditors
         protected override void OnEnter(EventArgs e) { base.OnEnter(e); props.RaiseEnter(this, e); }
         protected override void OnLeave(EventArgs e) { base.OnLeave(e); props.RaiseLeave(this, e); }
         protected override void OnValidating(CancelEventArgs e) { base.OnValidating(e); props.RaiseValidating(this, e); }
-        protected override void OnValidated(EventArgs e) { base.OnValidated(e); props.RaiseValidated(this, e); }
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
     }
 
@@ -368,7 +359,7 @@ namespace DevExpress.XtraEditors
                 foreach (var eb in Properties.Buttons.Where(x => x.Visible).Reverse())
                 {
                     var b = new Button { Text = eb.Image == null ? eb.Glyph : "", Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 22, Padding = Padding.Empty, Dock = eb.IsLeft ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
-                    b.Click += (s, e) => PerformClick(eb);
+                    b.Click += (s, e) => OnClickButton(new ButtonPressedEventArgs(eb));
                     Controls.Add(b); buttons.Add(b);
                 }
             if (Inner != null) { Inner.SendToBack(); Inner.BringToFront(); }
@@ -376,7 +367,6 @@ namespace DevExpress.XtraEditors
             base.OnPropertiesChanged();
             if (Box != null && Properties.TextEditStyle == TextEditStyles.DisableTextEditor) Box.ReadOnly = true;
         }
-        public void PerformClick(EditorButton button) => OnClickButton(new ButtonPressedEventArgs(button));
         protected virtual void OnClickButton(ButtonPressedEventArgs e) { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); }
     }
 
@@ -775,7 +765,6 @@ namespace DevExpress.XtraEditors.DXErrorProvider
         public ContainerControl ContainerControl { get => provider.ContainerControl; set => provider.ContainerControl = value; }
         public void SetError(Control c, string text) => provider.SetError(c, text);
         public void SetError(Control c, string text, ErrorType type) => provider.SetError(c, text);
-        public string GetError(Control c) => provider.GetError(c);
         public void ClearErrors() => provider.Clear();
     }
 }

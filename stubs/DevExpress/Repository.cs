@@ -42,20 +42,17 @@ namespace DevExpress.XtraEditors.Repository
         public FormatInfo EditFormat { get; } = new FormatInfo();
         public BaseEdit OwnerEdit => Owner;
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
-        public event EventHandler Click, DoubleClick, Enter, Leave, Validated;
+        public event EventHandler Click, DoubleClick, Enter, Leave;
         public event KeyEventHandler KeyDown, KeyUp;
         public event KeyPressEventHandler KeyPress;
         public event MouseEventHandler MouseDown, MouseUp;
         public event CancelEventHandler Validating;
         internal void RaiseEditValueChanged(object s, EventArgs e) => EditValueChanged?.Invoke(s, e);
-        internal void RaiseEditValueChanging(object s, ChangingEventArgs e) => EditValueChanging?.Invoke(s, e);
         internal void RaiseClick(object s, EventArgs e) => Click?.Invoke(s, e);
         internal void RaiseDoubleClick(object s, EventArgs e) => DoubleClick?.Invoke(s, e);
         internal void RaiseEnter(object s, EventArgs e) => Enter?.Invoke(s, e);
         internal void RaiseLeave(object s, EventArgs e) => Leave?.Invoke(s, e);
         internal void RaiseValidating(object s, CancelEventArgs e) => Validating?.Invoke(s, e);
-        internal void RaiseValidated(object s, EventArgs e) => Validated?.Invoke(s, e);
         internal void RaiseKeyDown(object s, KeyEventArgs e) => KeyDown?.Invoke(s, e);
         internal void RaiseKeyUp(object s, KeyEventArgs e) => KeyUp?.Invoke(s, e);
         internal void RaiseKeyPress(object s, KeyPressEventArgs e) => KeyPress?.Invoke(s, e);
@@ -74,9 +71,8 @@ namespace DevExpress.XtraEditors.Repository
         }
         public string GetDisplayText(FormatInfo format, object editValue) => format != null && editValue != null ? format.GetDisplayText(editValue) : GetDisplayText(editValue);
         // An editor that works with these settings (the grid's in-place editor).
-        public virtual BaseEdit CreateEditor() => new TextEdit();
+        protected internal virtual BaseEdit CreateEditor() => new TextEdit();
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
-        public BaseEdit CreateInplaceEditor() => CreateBoundEditor();
     }
 
     public class RepositoryItemCollection : List<RepositoryItem>
@@ -99,7 +95,7 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean AllowNullInput { get; set; }
         public EditValueChangedFiringMode EditValueChangedFiringMode { get; set; }
         public HorzAlignment TextAlignment { get; set; }
-        public override BaseEdit CreateEditor() => new TextEdit();
+        protected internal override BaseEdit CreateEditor() => new TextEdit();
         public override string GetDisplayText(object editValue)
         {
             if (DisplayFormat.FormatType == FormatType.None && Mask.MaskType == MaskType.Numeric && !string.IsNullOrEmpty(Mask.EditMask) && IsNumber(editValue))
@@ -118,7 +114,7 @@ namespace DevExpress.XtraEditors.Repository
         public TextEditStyles TextEditStyle { get => style; set { style = value; Changed(); } }
         public BorderStyles ButtonsStyle { get; set; }
         internal void RaiseButtonClick(object s, ButtonPressedEventArgs e) => ButtonClick?.Invoke(s, e);
-        public override BaseEdit CreateEditor() => new ButtonEdit();
+        protected internal override BaseEdit CreateEditor() => new ButtonEdit();
     }
 
     public class RepositoryItemPopupBase : RepositoryItemButtonEdit
@@ -153,7 +149,7 @@ namespace DevExpress.XtraEditors.Repository
         public bool Sorted { get; set; }
         public event EventHandler SelectedIndexChanged, SelectedValueChanged;
         internal void RaiseSelectedIndexChanged(object s) { SelectedIndexChanged?.Invoke(s, EventArgs.Empty); SelectedValueChanged?.Invoke(s, EventArgs.Empty); }
-        public override BaseEdit CreateEditor() => new ComboBoxEdit();
+        protected internal override BaseEdit CreateEditor() => new ComboBoxEdit();
     }
 
     public class RepositoryItemLookUpEditBase : RepositoryItemPopupBase
@@ -199,7 +195,7 @@ namespace DevExpress.XtraEditors.Repository
             foreach (PropertyDescriptor p in props) Columns.Add(new LookUpColumnInfo(p.Name, p.Name));
             Columns.EndUpdate();
         }
-        public override BaseEdit CreateEditor() => new LookUpEdit();
+        protected internal override BaseEdit CreateEditor() => new LookUpEdit();
     }
 
     public class RepositoryItemGridLookUpEdit : RepositoryItemLookUpEditBase
@@ -209,13 +205,13 @@ namespace DevExpress.XtraEditors.Repository
         public object PopupView { get => View; set => View = value; }
         public GridLookUpViewType ViewType { get; set; }
         public void PopulateViewColumns() { }
-        public override BaseEdit CreateEditor() => new GridLookUpEdit();
+        protected internal override BaseEdit CreateEditor() => new GridLookUpEdit();
     }
 
     public class RepositoryItemSearchLookUpEdit : RepositoryItemGridLookUpEdit
     {
         public bool ShowClearButton { get; set; } = true;
-        public override BaseEdit CreateEditor() => new SearchLookUpEdit();
+        protected internal override BaseEdit CreateEditor() => new SearchLookUpEdit();
     }
 
     public class RepositoryItemCheckEdit : RepositoryItem
@@ -241,7 +237,7 @@ namespace DevExpress.XtraEditors.Repository
         }
         internal object ValueOf(CheckState s) => s == CheckState.Checked ? ValueChecked : s == CheckState.Unchecked ? ValueUnchecked : ValueGrayed;
         public override string GetDisplayText(object editValue) => StateOf(editValue) == CheckState.Checked ? "Checked" : "Unchecked";
-        public override BaseEdit CreateEditor() => new CheckEdit();
+        protected internal override BaseEdit CreateEditor() => new CheckEdit();
     }
     public class CheckBoxOptions { public CheckBoxStyle Style { get; set; } public object SvgImageSize { get; set; } }
     public enum CheckBoxStyle { Default, CheckBox, Radio, Custom, SvgCheckBox1, SvgToggle1, SvgStar1 }
@@ -252,7 +248,7 @@ namespace DevExpress.XtraEditors.Repository
         public string OnText { get; set; } = "On";
         public string OffText { get; set; } = "Off";
         public bool ShowText { get; set; } = true;
-        public override BaseEdit CreateEditor() => new ToggleSwitch();
+        protected internal override BaseEdit CreateEditor() => new ToggleSwitch();
     }
 
     public class RepositoryItemRadioGroup : RepositoryItem
@@ -269,14 +265,14 @@ namespace DevExpress.XtraEditors.Repository
             int i = Items.GetItemIndexByValue(editValue);
             return i >= 0 ? Items[i].Description : base.GetDisplayText(editValue);
         }
-        public override BaseEdit CreateEditor() => new RadioGroup();
+        protected internal override BaseEdit CreateEditor() => new RadioGroup();
     }
 
     public class RepositoryItemCalcEdit : RepositoryItemPopupBase
     {
         public int Precision { get; set; } = 6;
         public bool ShowCloseButton { get; set; }
-        public override BaseEdit CreateEditor() => new CalcEdit();
+        protected internal override BaseEdit CreateEditor() => new CalcEdit();
     }
 
     public class RepositoryItemDateEdit : RepositoryItemPopupBase
@@ -289,7 +285,7 @@ namespace DevExpress.XtraEditors.Repository
         public DateTime MaxValue { get; set; }
         public DefaultBoolean ShowWeekNumbers { get; set; }
         public bool AllowWeekNumbers { get; set; }
-        public override BaseEdit CreateEditor() => new DateEdit();
+        protected internal override BaseEdit CreateEditor() => new DateEdit();
     }
 
     public class RepositoryItemMemoEdit : RepositoryItemTextEdit
@@ -298,14 +294,14 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean WordWrap { get; set; }
         public bool AcceptsReturn { get; set; } = true;
         public bool AcceptsTab { get; set; }
-        public override BaseEdit CreateEditor() => new MemoEdit();
+        protected internal override BaseEdit CreateEditor() => new MemoEdit();
     }
 
     public class RepositoryItemMemoExEdit : RepositoryItemPopupBase
     {
         public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
         public bool WordWrap { get; set; } = true;
-        public override BaseEdit CreateEditor() => new MemoExEdit();
+        protected internal override BaseEdit CreateEditor() => new MemoExEdit();
     }
 
     public class RepositoryItemPictureEdit : RepositoryItem
@@ -313,7 +309,7 @@ namespace DevExpress.XtraEditors.Repository
         PictureSizeMode sizeMode;
         public PictureSizeMode SizeMode { get => sizeMode; set { sizeMode = value; Changed(); } }
         public override string GetDisplayText(object editValue) => "";
-        public override BaseEdit CreateEditor() => new PictureEdit();
+        protected internal override BaseEdit CreateEditor() => new PictureEdit();
     }
 
     public class RepositoryItemCheckedComboBoxEdit : RepositoryItemPopupBase
@@ -354,7 +350,7 @@ namespace DevExpress.XtraEditors.Repository
             var vals = Convert.ToString(editValue).Split(SeparatorChar).Select(s => s.Trim()).Where(s => s != "").ToList();
             return string.Join(SeparatorChar + " ", Items.Where(i => vals.Contains(Convert.ToString(i.Value))).Select(i => i.ToString()));
         }
-        public override BaseEdit CreateEditor() => new CheckedComboBoxEdit();
+        protected internal override BaseEdit CreateEditor() => new CheckedComboBoxEdit();
     }
 
     public class RepositoryItemPopupContainerEdit : RepositoryItemPopupBase
@@ -362,6 +358,6 @@ namespace DevExpress.XtraEditors.Repository
         public PopupContainerControl PopupControl { get; set; }
         public event QueryResultValueEventHandler QueryResultValue;
         internal object RaiseQueryResultValue(object s, object v) { var a = new QueryResultValueEventArgs { Value = v }; QueryResultValue?.Invoke(s, a); return a.Value; }
-        public override BaseEdit CreateEditor() => new PopupContainerEdit();
+        protected internal override BaseEdit CreateEditor() => new PopupContainerEdit();
     }
 }

@@ -109,7 +109,6 @@ namespace DevExpress.Utils
     public class ToolTipItemCollection : List<BaseToolTipItem>
     {
         public ToolTipItem Add(string text) { var i = new ToolTipItem { Text = text }; Add(i); return i; }
-        public void AddSeparator() => Add(new ToolTipSeparatorItem());
     }
     public class SuperToolTip
     {
@@ -220,11 +219,6 @@ namespace DevExpress.LookAndFeel
         public string SkinName { get; set; } = "";
         public bool UseDefaultLookAndFeel { get; set; } = true;
         public bool UseWindowsXPTheme { get; set; }
-        public void SetSkinStyle(string skin) => SkinName = skin;
-        public void SetDefaultStyle() { Style = LookAndFeelStyle.Skin; SkinName = ""; }
-        public void SetFlatStyle() => Style = LookAndFeelStyle.Flat;
-        public void SetUltraFlatStyle() => Style = LookAndFeelStyle.UltraFlat;
-        public void SetStyle3D() => Style = LookAndFeelStyle.Style3D;
     }
     public class DefaultLookAndFeel : Component
     {
