@@ -249,6 +249,7 @@ namespace DevExpress.XtraEditors
         public void RefreshEditValue() => Show();
         public void BeginInit() { }
         public void EndInit() => Show();
+        protected override void Dispose(bool disposing) { if (props.Owner == this) props.Owner = null; base.Dispose(disposing); }
         protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) props.RaiseKeyDown(this, e); }
         protected override void OnKeyUp(KeyEventArgs e) { base.OnKeyUp(e); props.RaiseKeyUp(this, e); }
         protected override void OnKeyPress(KeyPressEventArgs e) { base.OnKeyPress(e); if (!e.Handled) props.RaiseKeyPress(this, e); }

@@ -58,7 +58,7 @@ namespace DevExpress.XtraEditors.Repository
         internal void RaiseKeyPress(object s, KeyPressEventArgs e) => KeyPress?.Invoke(s, e);
         internal void RaiseMouseDown(object s, MouseEventArgs e) => MouseDown?.Invoke(s, e);
         internal void RaiseMouseUp(object s, MouseEventArgs e) => MouseUp?.Invoke(s, e);
-        protected void Changed() { if (updates == 0) Owner?.OnPropertiesChanged(); }
+        protected void Changed() { if (updates == 0 && Owner != null && !Owner.IsDisposed) Owner.OnPropertiesChanged(); }
         public void BeginUpdate() => updates++;
         public void EndUpdate() { if (--updates <= 0) { updates = 0; Changed(); } }
         public void BeginInit() => updates++;
@@ -70,9 +70,10 @@ namespace DevExpress.XtraEditors.Repository
             return text;
         }
         public string GetDisplayText(FormatInfo format, object editValue) => format != null && editValue != null ? format.GetDisplayText(editValue) : GetDisplayText(editValue);
-        // An editor that works with these settings (the grid's in-place editor).
         protected internal virtual BaseEdit CreateEditor() => new TextEdit();
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
+        // An editor that works with these settings, for the grid (stubs/DevExpressGrid) to edit a cell with.
+        public BaseEdit CreateInplaceEditor() => CreateBoundEditor();
     }
 
     public class RepositoryItemCollection : List<RepositoryItem>
