@@ -55,12 +55,24 @@ namespace DevExpress.XtraEditors.Controls
         public Image Image { get => ImageOptions.Image; set => ImageOptions.Image = value; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public int Index { get; internal set; }
-        internal string Glyph => !string.IsNullOrEmpty(Caption) ? Caption : Kind switch
+        // Draws the button's face: its caption, else a sign for its kind.
+        internal void Paint(Graphics g, Rectangle r, Color color)
         {
-            ButtonPredefines.Combo => "▼", ButtonPredefines.Down => "▼", ButtonPredefines.DropDown => "▼", ButtonPredefines.Up => "▲",
-            ButtonPredefines.Close => "×", ButtonPredefines.Delete => "×", ButtonPredefines.Clear => "×", ButtonPredefines.Plus => "+", ButtonPredefines.Minus => "-",
-            ButtonPredefines.OK => "✓", ButtonPredefines.Search => "?", _ => "…"
-        };
+            int cx = r.X + r.Width / 2, cy = r.Y + r.Height / 2;
+            using (var b = new SolidBrush(color)) using (var p = new Pen(color, 1.5f))
+                switch (Kind)
+                {
+                    case ButtonPredefines.Combo: case ButtonPredefines.Down: case ButtonPredefines.DropDown: case ButtonPredefines.SpinDown:
+                        g.FillPolygon(b, new[] { new Point(cx - 4, cy - 2), new Point(cx + 4, cy - 2), new Point(cx, cy + 3) }); break;
+                    case ButtonPredefines.Up: case ButtonPredefines.SpinUp:
+                        g.FillPolygon(b, new[] { new Point(cx - 4, cy + 2), new Point(cx + 4, cy + 2), new Point(cx, cy - 3) }); break;
+                    case ButtonPredefines.Close: case ButtonPredefines.Delete: case ButtonPredefines.Clear:
+                        g.DrawLine(p, cx - 3, cy - 3, cx + 3, cy + 3); g.DrawLine(p, cx - 3, cy + 3, cx + 3, cy - 3); break;
+                    case ButtonPredefines.Plus: g.DrawLine(p, cx - 4, cy, cx + 4, cy); g.DrawLine(p, cx, cy - 4, cx, cy + 4); break;
+                    case ButtonPredefines.Minus: g.DrawLine(p, cx - 4, cy, cx + 4, cy); break;
+                    default: for (int i = -1; i <= 1; i++) g.FillRectangle(b, cx + i * 4 - 1, cy + 2, 2, 2); break;
+                }
+        }
     }
 
     public class EditorButtonCollection : Collection<EditorButton>

@@ -359,8 +359,9 @@ namespace DevExpress.XtraEditors
             if (Properties.TextEditStyle != TextEditStyles.HideTextEditor)
                 foreach (var eb in Properties.Buttons.Where(x => x.Visible).Reverse())
                 {
-                    var b = new Button { Text = eb.Image == null ? eb.Glyph : "", Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 22, Padding = Padding.Empty, Dock = eb.IsLeft ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
+                    var b = new Button { Text = eb.Caption, Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 22, Padding = Padding.Empty, Dock = eb.IsLeft != (RightToLeft == RightToLeft.Yes) ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
                     b.Click += (s, e) => OnClickButton(new ButtonPressedEventArgs(eb));
+                    if (eb.Image == null && string.IsNullOrEmpty(eb.Caption)) b.Paint += (s, e) => eb.Paint(e.Graphics, b.ClientRectangle, b.Enabled ? SystemColors.ControlText : SystemColors.GrayText);
                     Controls.Add(b); buttons.Add(b);
                 }
             if (Inner != null) { Inner.SendToBack(); Inner.BringToFront(); }
@@ -368,6 +369,7 @@ namespace DevExpress.XtraEditors
             base.OnPropertiesChanged();
             if (Box != null && Properties.TextEditStyle == TextEditStyles.DisableTextEditor) Box.ReadOnly = true;
         }
+        protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); if (Inner is TextBox) OnPropertiesChanged(); }
         protected virtual void OnClickButton(ButtonPressedEventArgs e) { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); }
     }
 
@@ -704,7 +706,8 @@ namespace DevExpress.XtraEditors
         void Arrange()
         {
             int n = radios.Count; if (n == 0) return;
-            int cols = Properties.Columns > 0 ? Properties.Columns : (Properties.ItemsLayout == RadioGroupItemsLayout.Flow ? n : n);
+            var cs = Inner.ClientSize;
+            int cols = Properties.Columns > 0 ? Properties.Columns : cs.Height >= n * 20 && cs.Width < n * 80 ? 1 : n;
             int rowsCount = (n + cols - 1) / cols;
             int w = Math.Max(1, (Inner.ClientSize.Width - 4) / cols), h = Math.Max(18, (Inner.ClientSize.Height - 4) / rowsCount);
             bool rtl = RightToLeft == RightToLeft.Yes;
