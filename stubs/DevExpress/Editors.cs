@@ -321,26 +321,36 @@ namespace DevExpress.XtraEditors
                 v = text.Trim() == "" ? null : DateTime.TryParseExact(text, m.EditMask, CultureInfo.CurrentCulture, DateTimeStyles.None, out var dt) || DateTime.TryParse(text, out dt) ? dt : (object)text;
             return v;
         }
+        // Numeric masks take digits and separators; a simple mask (e.g. 0000/00/00) fills its slots in place and puts in its literals.
         void MaskKey(TextBox b, KeyPressEventArgs e)
         {
             var m = Properties.Mask;
-            if (char.IsControl(e.KeyChar) || Properties.ReadOnly) return;
+            if (Properties.ReadOnly) return;
+            bool simple = m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask);
+            string mask = simple ? m.EditMask.Replace("\\", "") : "";
+            bool Slot(int i) => "09#L?&CAa".IndexOf(mask[i]) >= 0;
+            int pos = b.SelectionStart;
+            if (simple && e.KeyChar == '\b')
+            {
+                int p = Math.Min(pos, mask.Length) - 1;
+                while (p >= 0 && !Slot(p)) p--;
+                if (p >= 0 && p < b.TextLength) { b.Select(p, 1); b.SelectedText = "_"; b.SelectionStart = p; }
+                e.Handled = true;
+                return;
+            }
+            if (char.IsControl(e.KeyChar)) return;
             if (m.MaskType == MaskType.Numeric)
             {
                 var sep = CultureInfo.CurrentCulture.NumberFormat;
-                bool ok = char.IsDigit(e.KeyChar) || e.KeyChar == '-' || sep.NumberDecimalSeparator.IndexOf(e.KeyChar) >= 0 || sep.NumberGroupSeparator.IndexOf(e.KeyChar) >= 0;
-                e.Handled = !ok;
+                e.Handled = !(char.IsDigit(e.KeyChar) || e.KeyChar == '-' || sep.NumberDecimalSeparator.IndexOf(e.KeyChar) >= 0 || sep.NumberGroupSeparator.IndexOf(e.KeyChar) >= 0);
             }
-            else if (m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask))
+            else if (simple)
             {
-                string mask = m.EditMask.Replace("\\", "");
-                int pos = b.SelectionStart;
-                if (pos >= mask.Length) { e.Handled = true; return; }
-                if ("09#L?&CAa".IndexOf(mask[pos]) < 0 && e.KeyChar == mask[pos]) return;
-                while (pos < mask.Length && "09#L?&CAa".IndexOf(mask[pos]) < 0) { b.SelectedText = mask[pos].ToString(); pos++; }
-                if (pos >= mask.Length) { e.Handled = true; return; }
-                char k = mask[pos];
-                e.Handled = (k == '0' || k == '9') && !char.IsDigit(e.KeyChar) || (k == 'L' || k == '?') && !char.IsLetter(e.KeyChar);
+                while (pos < mask.Length && !Slot(pos)) { if (pos >= b.TextLength) b.AppendText(mask[pos].ToString()); pos++; b.SelectionStart = pos; }
+                char k = pos < mask.Length ? mask[pos] : ' ';
+                bool ok = pos < mask.Length && ((k == '0' || k == '9' || k == '#') ? char.IsDigit(e.KeyChar) : (k == 'L' || k == '?') ? char.IsLetter(e.KeyChar) : true);
+                if (ok) b.Select(pos, pos < b.TextLength ? 1 : 0);
+                e.Handled = !ok;
             }
         }
     }
