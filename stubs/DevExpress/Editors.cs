@@ -222,7 +222,8 @@ namespace DevExpress.XtraEditors
         // The hosted control took a new value from the user.
         protected void UserChanged(object value) { if (!showing) SetEditValue(value, false); }
         protected bool Showing => showing;
-        protected virtual void OnEditValueChanged() { EditValueChanged?.Invoke(this, EventArgs.Empty); props.RaiseEditValueChanged(this, EventArgs.Empty); }
+        protected bool Loading => props.Loading;
+        protected virtual void OnEditValueChanged() { if (Loading) return; EditValueChanged?.Invoke(this, EventArgs.Empty); props.RaiseEditValueChanged(this, EventArgs.Empty); }
         public event EventHandler EditValueChanged;
         // Settings (Properties) changed: show them.
         bool applied;
@@ -444,7 +445,7 @@ namespace DevExpress.XtraEditors
         }
         protected override Control CreateInner() => new ComboBox { DropDownStyle = ComboBoxStyle.DropDown, IntegralHeight = false };
         public event EventHandler SelectedIndexChanged, SelectedValueChanged;
-        protected virtual void OnSelectedIndexChanged() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); (base.Properties as RepositoryItemComboBox)?.RaiseSelectedIndexChanged(this); }
+        protected virtual void OnSelectedIndexChanged() { if (Loading) return; SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); (base.Properties as RepositoryItemComboBox)?.RaiseSelectedIndexChanged(this); }
         protected virtual IList ItemSource => new object[0];
         protected virtual object ItemValue(int index) => index >= 0 && index < ItemSource.Count ? ValueOf(ItemSource[index]) : (Combo.DropDownStyle == ComboBoxStyle.DropDown ? Combo.Text : null);
         protected virtual object ValueOf(object item) => item;
@@ -666,7 +667,7 @@ namespace DevExpress.XtraEditors
         {
             base.OnEditValueChanged();
             var st = CheckState;
-            if (st != last) { last = st; OnCheckedChanged(); }
+            if (st != last) { last = st; if (!Loading) OnCheckedChanged(); }
         }
         protected internal override void OnPropertiesChanged()
         {
@@ -728,7 +729,7 @@ namespace DevExpress.XtraEditors
                 radios[i].SetBounds(x, 2 + row * h, w, Math.Min(h, 24));
             }
         }
-        void RaiseSelected() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); Properties.RaiseSelectedIndexChanged(this); }
+        void RaiseSelected() { if (Loading) return; SelectedIndexChanged?.Invoke(this, EventArgs.Empty); Properties.RaiseSelectedIndexChanged(this); }
         protected override void ShowValue()
         {
             int i = Properties.Items.GetItemIndexByValue(EditValue);

@@ -61,8 +61,11 @@ namespace DevExpress.XtraEditors.Repository
         protected void Changed() { if (updates == 0 && Owner != null && !Owner.IsDisposed) Owner.OnPropertiesChanged(); }
         public void BeginUpdate() => updates++;
         public void EndUpdate() { if (--updates <= 0) { updates = 0; Changed(); } }
-        public void BeginInit() => updates++;
-        public void EndInit() => EndUpdate();
+        // While the designer initialises the settings (BeginInit..EndInit) the editor shows values but raises no change events.
+        int inits;
+        internal bool Loading => inits > 0;
+        public void BeginInit() { inits++; updates++; }
+        public void EndInit() { EndUpdate(); if (inits > 0) inits--; }
         // The text a grid cell or a standalone editor shows for a value.
         public virtual string GetDisplayText(object editValue)
         {
