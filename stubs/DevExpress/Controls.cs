@@ -20,8 +20,6 @@ namespace DevExpress.XtraEditors.Controls
     public enum EditValueChangedFiringMode { Default, Buffered }
     public enum PopupCloseMode { Normal, Cancel, Immediate, ButtonClick, CloseUpKey }
     public enum PictureSizeMode { Clip, Stretch, Zoom, StretchHorizontal, StretchVertical, Squeeze }
-    public enum SearchMode { OnlyInPopup, AutoComplete, AutoFilter, AutoSearch }
-    public enum HeaderClickMode { Default, AutoSearch, Sorting }
 
     public class EditorButtonImageOptions
     {
@@ -29,9 +27,7 @@ namespace DevExpress.XtraEditors.Controls
         public int ImageIndex { get; set; } = -1;
         public object Images { get; set; }
         public ImageLocation Location { get; set; }
-        public object SvgImage { get; set; }
         public Size SvgImageSize { get; set; }
-        public ImageAlignToText ImageToTextAlignment { get; set; }
     }
 
     public class EditorButton
@@ -59,19 +55,30 @@ namespace DevExpress.XtraEditors.Controls
         public Image Image { get => ImageOptions.Image; set => ImageOptions.Image = value; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public int Index { get; internal set; }
-        internal string Glyph => !string.IsNullOrEmpty(Caption) ? Caption : Kind switch
+        // Draws the button's face: its caption, else a sign for its kind.
+        internal void Paint(Graphics g, Rectangle r, Color color)
         {
-            ButtonPredefines.Combo => "▼", ButtonPredefines.Down => "▼", ButtonPredefines.DropDown => "▼", ButtonPredefines.Up => "▲",
-            ButtonPredefines.Close => "×", ButtonPredefines.Delete => "×", ButtonPredefines.Clear => "×", ButtonPredefines.Plus => "+", ButtonPredefines.Minus => "-",
-            ButtonPredefines.OK => "✓", ButtonPredefines.Search => "?", _ => "…"
-        };
+            int cx = r.X + r.Width / 2, cy = r.Y + r.Height / 2;
+            using (var b = new SolidBrush(color)) using (var p = new Pen(color, 1.5f))
+                switch (Kind)
+                {
+                    case ButtonPredefines.Combo: case ButtonPredefines.Down: case ButtonPredefines.DropDown: case ButtonPredefines.SpinDown:
+                        g.FillPolygon(b, new[] { new Point(cx - 4, cy - 2), new Point(cx + 4, cy - 2), new Point(cx, cy + 3) }); break;
+                    case ButtonPredefines.Up: case ButtonPredefines.SpinUp:
+                        g.FillPolygon(b, new[] { new Point(cx - 4, cy + 2), new Point(cx + 4, cy + 2), new Point(cx, cy - 3) }); break;
+                    case ButtonPredefines.Close: case ButtonPredefines.Delete: case ButtonPredefines.Clear:
+                        g.DrawLine(p, cx - 3, cy - 3, cx + 3, cy + 3); g.DrawLine(p, cx - 3, cy + 3, cx + 3, cy - 3); break;
+                    case ButtonPredefines.Plus: g.DrawLine(p, cx - 4, cy, cx + 4, cy); g.DrawLine(p, cx, cy - 4, cx, cy + 4); break;
+                    case ButtonPredefines.Minus: g.DrawLine(p, cx - 4, cy, cx + 4, cy); break;
+                    default: for (int i = -1; i <= 1; i++) g.FillRectangle(b, cx + i * 4 - 1, cy + 2, 2, 2); break;
+                }
+        }
     }
 
     public class EditorButtonCollection : Collection<EditorButton>
     {
         internal Action Changed;
         public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
-        public int VisibleCount => this.Count(b => b.Visible);
         protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); Renumber(); }
         protected override void RemoveItem(int index) { base.RemoveItem(index); Renumber(); }
         protected override void ClearItems() { base.ClearItems(); Changed?.Invoke(); }
@@ -85,13 +92,6 @@ namespace DevExpress.XtraEditors.Controls
     }
     public delegate void ButtonPressedEventHandler(object sender, ButtonPressedEventArgs e);
 
-    public class ChangingEventArgs : CancelEventArgs
-    {
-        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
-        public object OldValue { get; }
-        public object NewValue { get; set; }
-    }
-    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
 
     public class CloseUpEventArgs : EventArgs
     {
@@ -111,28 +111,6 @@ namespace DevExpress.XtraEditors.Controls
 
     public class QueryResultValueEventArgs : EventArgs { public object Value { get; set; } }
     public delegate void QueryResultValueEventHandler(object sender, QueryResultValueEventArgs e);
-    public class QueryDisplayTextEventArgs : EventArgs
-    {
-        public QueryDisplayTextEventArgs(object value, string text) { EditValue = value; DisplayText = text; }
-        public object EditValue { get; }
-        public string DisplayText { get; set; }
-    }
-    public delegate void QueryDisplayTextEventHandler(object sender, QueryDisplayTextEventArgs e);
-    public class CustomDisplayTextEventArgs : EventArgs
-    {
-        public CustomDisplayTextEventArgs(object value, string text) { Value = value; DisplayText = text; }
-        public object Value { get; }
-        public string DisplayText { get; set; }
-    }
-    public delegate void CustomDisplayTextEventHandler(object sender, CustomDisplayTextEventArgs e);
-    public class ProcessNewValueEventArgs : EventArgs
-    {
-        public ProcessNewValueEventArgs(object value) { DisplayValue = value; }
-        public object DisplayValue { get; set; }
-        public bool Handled { get; set; }
-    }
-    public delegate void ProcessNewValueEventHandler(object sender, ProcessNewValueEventArgs e);
-
     public class RadioGroupItem
     {
         public RadioGroupItem() { }
@@ -161,7 +139,7 @@ namespace DevExpress.XtraEditors.Controls
 
     public class RadioGroupItemCollection : NotifyingCollection<RadioGroupItem>
     {
-        public int GetItemIndexByValue(object value) { for (int i = 0; i < Count; i++) if (ValueCompare.Same(this[i].Value, value)) return i; return -1; }
+        internal int GetItemIndexByValue(object value) { for (int i = 0; i < Count; i++) if (ValueCompare.Same(this[i].Value, value)) return i; return -1; }
         public RadioGroupItem Add(object value, string description) { var r = new RadioGroupItem(value, description); Add(r); return r; }
     }
 
@@ -175,23 +153,6 @@ namespace DevExpress.XtraEditors.Controls
     public class ComboBoxItemCollection : NotifyingCollection<object>
     {
         public new int Add(object item) { base.Add(item); return Count - 1; }
-    }
-
-    public class ImageComboBoxItem : ComboBoxItem
-    {
-        public ImageComboBoxItem() { }
-        public ImageComboBoxItem(object value) : base(value) { Description = Convert.ToString(value); }
-        public ImageComboBoxItem(string description, object value) : base(value) { Description = description; }
-        public ImageComboBoxItem(string description, object value, int imageIndex) : this(description, value) { ImageIndex = imageIndex; }
-        public ImageComboBoxItem(string description, int imageIndex) : this(description, (object)description, imageIndex) { }
-        public string Description { get; set; }
-        public int ImageIndex { get; set; } = -1;
-        public override string ToString() => Description;
-    }
-    public class ImageComboBoxItemCollection : ComboBoxItemCollection
-    {
-        public int Add(string description, object value, int imageIndex) => Add(new ImageComboBoxItem(description, value, imageIndex));
-        public ImageComboBoxItem GetItem(object value) => this.OfType<ImageComboBoxItem>().FirstOrDefault(i => ValueCompare.Same(i.Value, value));
     }
 
     public class CheckedListBoxItem
@@ -218,7 +179,6 @@ namespace DevExpress.XtraEditors.Controls
         public CheckedListBoxItem Add(object value, string description) { var i = new CheckedListBoxItem(value, description); base.Add(i); return i; }
         public CheckedListBoxItem Add(object value, string description, CheckState state, bool enabled) { var i = new CheckedListBoxItem(value, description, state, enabled); base.Add(i); return i; }
         public List<object> GetCheckedValues() => this.Where(i => i.CheckState == CheckState.Checked).Select(i => i.Value).ToList();
-        public CheckedListBoxItem this[object value] => this.FirstOrDefault(i => ValueCompare.Same(i.Value, value));
     }
 
     public class LookUpColumnInfo
@@ -246,9 +206,7 @@ namespace DevExpress.XtraEditors.Controls
     }
     public class LookUpColumnInfoCollection : NotifyingCollection<LookUpColumnInfo>
     {
-        public LookUpColumnInfo this[string fieldName] => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
         public LookUpColumnInfo Add(string fieldName, string caption) { var c = new LookUpColumnInfo(fieldName, caption); Add(c); return c; }
-        public int VisibleCount => this.Count(c => c.Visible);
     }
 
     public class Localizer
@@ -283,14 +241,7 @@ namespace DevExpress.XtraEditors.Mask
     {
         public MaskType MaskType { get; set; }
         public string EditMask { get; set; } = "";
-        public bool UseMaskAsDisplayFormat { get; set; }
-        public char PlaceHolder { get; set; } = '_';
-        public bool SaveLiteral { get; set; } = true;
-        public bool IgnoreMaskBlank { get; set; } = true;
-        public bool ShowPlaceHolders { get; set; } = true;
         public bool BeepOnError { get; set; }
-        public AutoCompleteType AutoComplete { get; set; }
         public System.Globalization.CultureInfo Culture { get; set; }
-        public void Assign(MaskProperties m) { MaskType = m.MaskType; EditMask = m.EditMask; UseMaskAsDisplayFormat = m.UseMaskAsDisplayFormat; PlaceHolder = m.PlaceHolder; SaveLiteral = m.SaveLiteral; }
     }
 }

@@ -26,7 +26,6 @@ namespace DevExpress.XtraEditors.Repository
         public bool AutoHeight { get; set; } = true;
         public bool ReadOnly { get => readOnly; set { readOnly = value; Changed(); } }
         public bool Enabled { get; set; } = true;
-        public bool AllowFocused { get; set; } = true;
         public BorderStyles BorderStyle { get; set; }
         public string NullText { get; set; } = "";
         public string AccessibleName { get; set; }
@@ -41,63 +40,44 @@ namespace DevExpress.XtraEditors.Repository
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public FormatInfo EditFormat { get; } = new FormatInfo();
-        public virtual string EditorTypeName => GetType().Name.Replace("RepositoryItem", "");
         public BaseEdit OwnerEdit => Owner;
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
-        public event CustomDisplayTextEventHandler CustomDisplayText;
-        public event EventHandler Click, DoubleClick, Enter, Leave, Validated;
+        public event EventHandler Click, DoubleClick, Enter, Leave;
         public event KeyEventHandler KeyDown, KeyUp;
         public event KeyPressEventHandler KeyPress;
         public event MouseEventHandler MouseDown, MouseUp;
         public event CancelEventHandler Validating;
-        public event ConvertEditValueEventHandler ParseEditValue, FormatEditValue;
         internal void RaiseEditValueChanged(object s, EventArgs e) => EditValueChanged?.Invoke(s, e);
-        internal void RaiseEditValueChanging(object s, ChangingEventArgs e) => EditValueChanging?.Invoke(s, e);
         internal void RaiseClick(object s, EventArgs e) => Click?.Invoke(s, e);
         internal void RaiseDoubleClick(object s, EventArgs e) => DoubleClick?.Invoke(s, e);
         internal void RaiseEnter(object s, EventArgs e) => Enter?.Invoke(s, e);
         internal void RaiseLeave(object s, EventArgs e) => Leave?.Invoke(s, e);
         internal void RaiseValidating(object s, CancelEventArgs e) => Validating?.Invoke(s, e);
-        internal void RaiseValidated(object s, EventArgs e) => Validated?.Invoke(s, e);
         internal void RaiseKeyDown(object s, KeyEventArgs e) => KeyDown?.Invoke(s, e);
         internal void RaiseKeyUp(object s, KeyEventArgs e) => KeyUp?.Invoke(s, e);
         internal void RaiseKeyPress(object s, KeyPressEventArgs e) => KeyPress?.Invoke(s, e);
         internal void RaiseMouseDown(object s, MouseEventArgs e) => MouseDown?.Invoke(s, e);
         internal void RaiseMouseUp(object s, MouseEventArgs e) => MouseUp?.Invoke(s, e);
-        internal object RaiseParse(object v) { if (ParseEditValue == null) return v; var a = new ConvertEditValueEventArgs(v); ParseEditValue(Owner ?? (object)this, a); return a.Value; }
-        internal object RaiseFormat(object v) { if (FormatEditValue == null) return v; var a = new ConvertEditValueEventArgs(v); FormatEditValue(Owner ?? (object)this, a); return a.Value; }
-        protected void Changed() { if (updates == 0) Owner?.OnPropertiesChanged(); }
+        protected void Changed() { if (updates == 0 && Owner != null && !Owner.IsDisposed) Owner.OnPropertiesChanged(); }
         public void BeginUpdate() => updates++;
         public void EndUpdate() { if (--updates <= 0) { updates = 0; Changed(); } }
-        public void BeginInit() => updates++;
-        public void EndInit() => EndUpdate();
-        public virtual void Assign(RepositoryItem item)
-        {
-            readOnly = item.readOnly; AutoHeight = item.AutoHeight; NullText = item.NullText; BorderStyle = item.BorderStyle;
-            DisplayFormat.Assign(item.DisplayFormat); EditFormat.Assign(item.EditFormat); Appearance.Assign(item.Appearance);
-        }
+        // While the designer initialises the settings (BeginInit..EndInit) the editor shows values but raises no change events.
+        int inits;
+        internal bool Loading => inits > 0;
+        public void BeginInit() { inits++; updates++; }
+        public void EndInit() { EndUpdate(); if (inits > 0) inits--; }
         // The text a grid cell or a standalone editor shows for a value.
         public virtual string GetDisplayText(object editValue)
         {
             string text = editValue == null || editValue is DBNull ? NullText : DisplayFormat.GetDisplayText(editValue);
-            if (CustomDisplayText != null) { var a = new CustomDisplayTextEventArgs(editValue, text); CustomDisplayText(this, a); text = a.DisplayText; }
             return text;
         }
         public string GetDisplayText(FormatInfo format, object editValue) => format != null && editValue != null ? format.GetDisplayText(editValue) : GetDisplayText(editValue);
-        // An editor that works with these settings (the grid's in-place editor).
-        public virtual BaseEdit CreateEditor() => new TextEdit();
+        protected internal virtual BaseEdit CreateEditor() => new TextEdit();
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
+        // An editor that works with these settings, for the grid (stubs/DevExpressGrid) to edit a cell with.
         public BaseEdit CreateInplaceEditor() => CreateBoundEditor();
     }
-
-    public class ConvertEditValueEventArgs : EventArgs
-    {
-        public ConvertEditValueEventArgs(object value) { Value = value; }
-        public object Value { get; set; }
-        public bool Handled { get; set; }
-    }
-    public delegate void ConvertEditValueEventHandler(object sender, ConvertEditValueEventArgs e);
 
     public class RepositoryItemCollection : List<RepositoryItem>
     {
@@ -112,22 +92,14 @@ namespace DevExpress.XtraEditors.Repository
         public int MaxLength { get => maxLength; set { maxLength = value; Changed(); } }
         public CharacterCasing CharacterCasing { get; set; }
         public char PasswordChar { get; set; }
-        public bool UseSystemPasswordChar { get; set; }
         public bool HideSelection { get; set; } = true;
         public string NullValuePrompt { get; set; }
         public bool NullValuePromptShowForEmptyValue { get; set; }
         public bool ValidateOnEnterKey { get; set; }
-        public bool ShowNullValuePromptWhenFocused { get; set; }
         public DefaultBoolean AllowNullInput { get; set; }
         public EditValueChangedFiringMode EditValueChangedFiringMode { get; set; }
-        public int EditValueChangedDelay { get; set; }
         public HorzAlignment TextAlignment { get; set; }
-        public override BaseEdit CreateEditor() => new TextEdit();
-        public override void Assign(RepositoryItem item)
-        {
-            base.Assign(item);
-            if (item is RepositoryItemTextEdit t) { Mask.Assign(t.Mask); maxLength = t.maxLength; CharacterCasing = t.CharacterCasing; PasswordChar = t.PasswordChar; }
-        }
+        protected internal override BaseEdit CreateEditor() => new TextEdit();
         public override string GetDisplayText(object editValue)
         {
             if (DisplayFormat.FormatType == FormatType.None && Mask.MaskType == MaskType.Numeric && !string.IsNullOrEmpty(Mask.EditMask) && IsNumber(editValue))
@@ -142,37 +114,32 @@ namespace DevExpress.XtraEditors.Repository
         TextEditStyles style;
         public RepositoryItemButtonEdit() { Buttons.Changed = Changed; Buttons.Add(new EditorButton()); }
         public EditorButtonCollection Buttons { get; } = new EditorButtonCollection();
+        public event ButtonPressedEventHandler ButtonClick;
         public TextEditStyles TextEditStyle { get => style; set { style = value; Changed(); } }
         public BorderStyles ButtonsStyle { get; set; }
-        public event ButtonPressedEventHandler ButtonClick, ButtonPressed;
         internal void RaiseButtonClick(object s, ButtonPressedEventArgs e) => ButtonClick?.Invoke(s, e);
-        internal void RaiseButtonPressed(object s, ButtonPressedEventArgs e) => ButtonPressed?.Invoke(s, e);
-        public override BaseEdit CreateEditor() => new ButtonEdit();
+        protected internal override BaseEdit CreateEditor() => new ButtonEdit();
     }
 
     public class RepositoryItemPopupBase : RepositoryItemButtonEdit
     {
         public RepositoryItemPopupBase() { Buttons.Clear(); Buttons.Add(new EditorButton(ButtonPredefines.Combo)); }
         public bool ShowPopupCloseButton { get; set; } = true;
-        public bool PopupSizeable { get; set; } = true;
         public bool CloseOnOuterMouseClick { get; set; } = true;
-        public bool ShowDropDown { get; set; } = true;
-        public bool ImmediatePopup { get; set; }
         public bool ShowPopupShadow { get; set; }
         public KeyShortcut CloseUpKey { get; set; } = KeyShortcut.Empty;
         public Size PopupFormSize { get; set; }
         public Size PopupFormMinSize { get; set; }
         public PopupBorderStyles PopupBorderStyle { get; set; }
         public AppearanceObject AppearanceDropDown { get; } = new AppearanceObject();
+        public event CancelEventHandler QueryPopUp;
         public bool SuppressMouseEventOnOuterMouseClick { get; set; }
         public bool CloseOnLostFocus { get; set; } = true;
         public PopupWidthMode PopupWidthMode { get; set; }
-        public event CancelEventHandler QueryPopUp, QueryCloseUp;
         public event EventHandler Popup;
         public event CloseUpEventHandler CloseUp;
         public event ClosedEventHandler Closed;
         internal void RaiseQueryPopUp(object s, CancelEventArgs e) => QueryPopUp?.Invoke(s, e);
-        internal void RaiseQueryCloseUp(object s, CancelEventArgs e) => QueryCloseUp?.Invoke(s, e);
         internal void RaisePopup(object s) => Popup?.Invoke(s, EventArgs.Empty);
         internal void RaiseCloseUp(object s, CloseUpEventArgs e) => CloseUp?.Invoke(s, e);
         internal void RaiseClosed(object s, ClosedEventArgs e) => Closed?.Invoke(s, e);
@@ -183,26 +150,10 @@ namespace DevExpress.XtraEditors.Repository
         public RepositoryItemComboBox() { Items.Changed = Changed; }
         public virtual ComboBoxItemCollection Items { get; } = new ComboBoxItemCollection();
         public int DropDownRows { get; set; } = 7;
-        public int DropDownItemHeight { get; set; }
         public bool Sorted { get; set; }
-        public bool CycleOnDblClick { get; set; } = true;
-        public bool UseCtrlScroll { get; set; }
-        public bool AutoComplete { get; set; } = true;
-        public bool CaseSensitiveSearch { get; set; }
         public event EventHandler SelectedIndexChanged, SelectedValueChanged;
         internal void RaiseSelectedIndexChanged(object s) { SelectedIndexChanged?.Invoke(s, EventArgs.Empty); SelectedValueChanged?.Invoke(s, EventArgs.Empty); }
-        public override BaseEdit CreateEditor() => new ComboBoxEdit();
-    }
-
-    public class RepositoryItemImageComboBox : RepositoryItemComboBox
-    {
-        public override ComboBoxItemCollection Items => items;
-        readonly ImageComboBoxItemCollection items = new ImageComboBoxItemCollection();
-        public RepositoryItemImageComboBox() { items.Changed = Changed; }
-        public object SmallImages { get; set; }
-        public object LargeImages { get; set; }
-        public override string GetDisplayText(object editValue) => items.GetItem(editValue)?.Description ?? base.GetDisplayText(editValue);
-        public override BaseEdit CreateEditor() => new ImageComboBoxEdit();
+        protected internal override BaseEdit CreateEditor() => new ComboBoxEdit();
     }
 
     public class RepositoryItemLookUpEditBase : RepositoryItemPopupBase
@@ -212,14 +163,10 @@ namespace DevExpress.XtraEditors.Repository
         public string ValueMember { get => valueMember; set { valueMember = value ?? ""; Changed(); } }
         public string DisplayMember { get => displayMember; set { displayMember = value ?? ""; Changed(); } }
         public string KeyMember { get; set; } = "";
-        public int PopupWidth { get; set; }
         public int DropDownRows { get; set; } = 7;
         public BestFitMode BestFitMode { get; set; }
-        public bool ShowHeader { get; set; } = true;
         public bool ShowFooter { get; set; } = true;
-        public bool CaseSensitiveSearch { get; set; }
         public new DefaultBoolean AllowNullInput { get; set; }
-        public event ProcessNewValueEventHandler ProcessNewValue;
         internal IList Rows() => dataSource == null ? new object[0] : ListBindingHelper.GetList(dataSource, null) as IList ?? new object[0];
         internal static object Field(object row, string member)
         {
@@ -229,21 +176,13 @@ namespace DevExpress.XtraEditors.Repository
             if (row is DataRow r) return r.Table.Columns.Contains(member) ? r[member] : null;
             return TypeDescriptor.GetProperties(row).Find(member, true)?.GetValue(row);
         }
-        public object GetDataSourceRowByKeyValue(object keyValue) => Rows().Cast<object>().FirstOrDefault(r => ValueCompare.Same(Field(r, ValueMember), keyValue));
-        public object GetDataSourceRowByDisplayValue(object displayValue) => Rows().Cast<object>().FirstOrDefault(r => ValueCompare.Same(Field(r, DisplayMember), displayValue));
-        public object GetDisplayValueByKeyValue(object keyValue) { var r = GetDataSourceRowByKeyValue(keyValue); return r == null ? null : Field(r, DisplayMember); }
-        public object GetKeyValueByDisplayValue(object displayValue) { var r = GetDataSourceRowByDisplayValue(displayValue); return r == null ? null : Field(r, ValueMember); }
-        public object GetKeyValueByDisplayText(string displayText) => GetKeyValueByDisplayValue(displayText);
-        public object GetDataSourceValue(string fieldName, int rowIndex) { var l = Rows(); return rowIndex >= 0 && rowIndex < l.Count ? Field(l[rowIndex], fieldName) : null; }
-        public object GetDataSourceValue(object column, int rowIndex) => GetDataSourceValue(column is LookUpColumnInfo c ? c.FieldName : Convert.ToString(column), rowIndex);
-        public int GetDataSourceRowIndex(string fieldName, object value) { var l = Rows(); for (int i = 0; i < l.Count; i++) if (ValueCompare.Same(Field(l[i], fieldName), value)) return i; return -1; }
+        internal object GetDataSourceRowByKeyValue(object keyValue) => Rows().Cast<object>().FirstOrDefault(r => ValueCompare.Same(Field(r, ValueMember), keyValue));
         public override string GetDisplayText(object editValue)
         {
             if (editValue == null || editValue is DBNull) return base.GetDisplayText(editValue);
             var r = GetDataSourceRowByKeyValue(editValue);
             return r == null ? base.GetDisplayText(null) : Convert.ToString(Field(r, DisplayMember));
         }
-        internal bool RaiseProcessNewValue(object s, ProcessNewValueEventArgs e) { ProcessNewValue?.Invoke(s, e); return e.Handled; }
         public void ForceInitialize() { }
     }
 
@@ -251,13 +190,8 @@ namespace DevExpress.XtraEditors.Repository
     {
         public RepositoryItemLookUpEdit() { Columns.Changed = Changed; }
         public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
-        public int AutoSearchColumnIndex { get; set; }
-        public int SortColumnIndex { get; set; }
-        public SearchMode SearchMode { get; set; }
-        public HeaderClickMode HeaderClickMode { get; set; }
         public bool ShowLines { get; set; } = true;
         public bool HighlightedItemStyle { get; set; }
-        public DefaultBoolean AllowDropDownWhenReadOnly { get; set; }
         public void PopulateColumns()
         {
             Columns.BeginUpdate(); Columns.Clear();
@@ -265,7 +199,7 @@ namespace DevExpress.XtraEditors.Repository
             foreach (PropertyDescriptor p in props) Columns.Add(new LookUpColumnInfo(p.Name, p.Name));
             Columns.EndUpdate();
         }
-        public override BaseEdit CreateEditor() => new LookUpEdit();
+        protected internal override BaseEdit CreateEditor() => new LookUpEdit();
     }
 
     public class RepositoryItemGridLookUpEdit : RepositoryItemLookUpEditBase
@@ -274,19 +208,14 @@ namespace DevExpress.XtraEditors.Repository
         public object View { get; set; }
         public object PopupView { get => View; set => View = value; }
         public GridLookUpViewType ViewType { get; set; }
-        public GridLookUpViewType PopupViewType { get; set; }
-        public int PopupFilterMode { get; set; }
-        public bool AutoComplete { get; set; }
-        public bool ShowAddNewButton { get; set; }
         public void PopulateViewColumns() { }
-        public override BaseEdit CreateEditor() => new GridLookUpEdit();
+        protected internal override BaseEdit CreateEditor() => new GridLookUpEdit();
     }
 
     public class RepositoryItemSearchLookUpEdit : RepositoryItemGridLookUpEdit
     {
         public bool ShowClearButton { get; set; } = true;
-        public string FindModeText { get; set; }
-        public override BaseEdit CreateEditor() => new SearchLookUpEdit();
+        protected internal override BaseEdit CreateEditor() => new SearchLookUpEdit();
     }
 
     public class RepositoryItemCheckEdit : RepositoryItem
@@ -297,15 +226,8 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueChecked { get; set; } = true;
         public object ValueUnchecked { get; set; } = false;
         public object ValueGrayed { get; set; }
-        public bool AllowGrayed { get; set; }
         public StyleIndeterminate NullStyle { get; set; }
         public CheckStyles CheckStyle { get; set; }
-        public Image PictureChecked { get; set; }
-        public Image PictureUnchecked { get; set; }
-        public Image PictureGrayed { get; set; }
-        public int RadioGroupIndex { get; set; } = -1;
-        public bool FullFocusRect { get; set; }
-        public CheckBoxOptions CheckBoxOptions { get; } = new CheckBoxOptions();
         public ImageOptionsCheck ImageOptions { get; } = new ImageOptionsCheck();
         public event EventHandler CheckedChanged, CheckStateChanged;
         internal void RaiseCheckedChanged(object s) { CheckedChanged?.Invoke(s, EventArgs.Empty); CheckStateChanged?.Invoke(s, EventArgs.Empty); }
@@ -319,7 +241,7 @@ namespace DevExpress.XtraEditors.Repository
         }
         internal object ValueOf(CheckState s) => s == CheckState.Checked ? ValueChecked : s == CheckState.Unchecked ? ValueUnchecked : ValueGrayed;
         public override string GetDisplayText(object editValue) => StateOf(editValue) == CheckState.Checked ? "Checked" : "Unchecked";
-        public override BaseEdit CreateEditor() => new CheckEdit();
+        protected internal override BaseEdit CreateEditor() => new CheckEdit();
     }
     public class CheckBoxOptions { public CheckBoxStyle Style { get; set; } public object SvgImageSize { get; set; } }
     public enum CheckBoxStyle { Default, CheckBox, Radio, Custom, SvgCheckBox1, SvgToggle1, SvgStar1 }
@@ -330,7 +252,7 @@ namespace DevExpress.XtraEditors.Repository
         public string OnText { get; set; } = "On";
         public string OffText { get; set; } = "Off";
         public bool ShowText { get; set; } = true;
-        public override BaseEdit CreateEditor() => new ToggleSwitch();
+        protected internal override BaseEdit CreateEditor() => new ToggleSwitch();
     }
 
     public class RepositoryItemRadioGroup : RepositoryItem
@@ -340,9 +262,6 @@ namespace DevExpress.XtraEditors.Repository
         public RadioGroupItemCollection Items { get; } = new RadioGroupItemCollection();
         public int Columns { get => columns; set { columns = value; Changed(); } }
         public RadioGroupItemsLayout ItemsLayout { get => layout; set { layout = value; Changed(); } }
-        public bool EnableFocusRect { get; set; }
-        public HorzAlignment ItemHorzAlignment { get; set; }
-        public VertAlignment ItemVertAlignment { get; set; }
         public event EventHandler SelectedIndexChanged;
         internal void RaiseSelectedIndexChanged(object s) => SelectedIndexChanged?.Invoke(s, EventArgs.Empty);
         public override string GetDisplayText(object editValue)
@@ -350,24 +269,14 @@ namespace DevExpress.XtraEditors.Repository
             int i = Items.GetItemIndexByValue(editValue);
             return i >= 0 ? Items[i].Description : base.GetDisplayText(editValue);
         }
-        public override BaseEdit CreateEditor() => new RadioGroup();
-    }
-
-    public class RepositoryItemSpinEdit : RepositoryItemButtonEdit
-    {
-        public RepositoryItemSpinEdit() { Buttons.Clear(); Buttons.Add(new EditorButton(ButtonPredefines.SpinUp)); }
-        public decimal MinValue { get; set; }
-        public decimal MaxValue { get; set; }
-        public decimal Increment { get; set; } = 1;
-        public bool IsFloatValue { get; set; } = true;
-        public override BaseEdit CreateEditor() => new SpinEdit();
+        protected internal override BaseEdit CreateEditor() => new RadioGroup();
     }
 
     public class RepositoryItemCalcEdit : RepositoryItemPopupBase
     {
         public int Precision { get; set; } = 6;
         public bool ShowCloseButton { get; set; }
-        public override BaseEdit CreateEditor() => new CalcEdit();
+        protected internal override BaseEdit CreateEditor() => new CalcEdit();
     }
 
     public class RepositoryItemDateEdit : RepositoryItemPopupBase
@@ -378,14 +287,9 @@ namespace DevExpress.XtraEditors.Repository
         RepositoryItemDateEdit(int inner) { }
         public DateTime MinValue { get; set; }
         public DateTime MaxValue { get; set; }
-        public DefaultBoolean VistaDisplayMode { get; set; }
         public DefaultBoolean ShowWeekNumbers { get; set; }
         public bool AllowWeekNumbers { get; set; }
-        public bool ShowToday { get; set; } = true;
-        public bool ShowClear { get; set; } = true;
-        public DefaultBoolean VistaEditTime { get; set; }
-        public int CalendarView { get; set; }
-        public override BaseEdit CreateEditor() => new DateEdit();
+        protected internal override BaseEdit CreateEditor() => new DateEdit();
     }
 
     public class RepositoryItemMemoEdit : RepositoryItemTextEdit
@@ -394,30 +298,22 @@ namespace DevExpress.XtraEditors.Repository
         public DefaultBoolean WordWrap { get; set; }
         public bool AcceptsReturn { get; set; } = true;
         public bool AcceptsTab { get; set; }
-        public int LinesCount { get; set; }
-        public override BaseEdit CreateEditor() => new MemoEdit();
+        protected internal override BaseEdit CreateEditor() => new MemoEdit();
     }
 
     public class RepositoryItemMemoExEdit : RepositoryItemPopupBase
     {
         public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
-        public bool ShowIcon { get; set; } = true;
         public bool WordWrap { get; set; } = true;
-        public override BaseEdit CreateEditor() => new MemoExEdit();
+        protected internal override BaseEdit CreateEditor() => new MemoExEdit();
     }
 
     public class RepositoryItemPictureEdit : RepositoryItem
     {
         PictureSizeMode sizeMode;
         public PictureSizeMode SizeMode { get => sizeMode; set { sizeMode = value; Changed(); } }
-        public ContentAlignment PictureAlignment { get; set; } = ContentAlignment.MiddleCenter;
-        public bool ShowMenu { get; set; } = true;
-        public bool ShowZoomSubMenu { get; set; }
-        public bool ShowCameraMenuItem { get; set; }
-        public int PictureStoreMode { get; set; }
-        public int ZoomPercent { get; set; } = 100;
         public override string GetDisplayText(object editValue) => "";
-        public override BaseEdit CreateEditor() => new PictureEdit();
+        protected internal override BaseEdit CreateEditor() => new PictureEdit();
     }
 
     public class RepositoryItemCheckedComboBoxEdit : RepositoryItemPopupBase
@@ -432,14 +328,11 @@ namespace DevExpress.XtraEditors.Repository
         public bool SelectAllItemVisible { get; set; } = true;
         public char SeparatorChar { get; set; } = ',';
         public bool AllowMultiSelect { get; set; }
-        public bool ShowButtons { get; set; } = true;
-        public bool ShowAllItemCaption { get; set; }
         public int DropDownRows { get; set; } = 7;
         public bool IncrementalSearch { get; set; }
         public bool ShowToolTipForTrimmedText { get; set; }
         public bool ItemAutoHeight { get; set; }
         public DefaultBoolean ForceUpdateEditValue { get; set; }
-        public DefaultBoolean ShowToolTipForTrimmedTextSet { get; set; }
         public CheckedListBoxItemCollection GetItems() => Items;
         void FillFromSource()
         {
@@ -461,17 +354,14 @@ namespace DevExpress.XtraEditors.Repository
             var vals = Convert.ToString(editValue).Split(SeparatorChar).Select(s => s.Trim()).Where(s => s != "").ToList();
             return string.Join(SeparatorChar + " ", Items.Where(i => vals.Contains(Convert.ToString(i.Value))).Select(i => i.ToString()));
         }
-        public override BaseEdit CreateEditor() => new CheckedComboBoxEdit();
+        protected internal override BaseEdit CreateEditor() => new CheckedComboBoxEdit();
     }
 
     public class RepositoryItemPopupContainerEdit : RepositoryItemPopupBase
     {
         public PopupContainerControl PopupControl { get; set; }
-        public bool PopupSizeable2 { get; set; }
         public event QueryResultValueEventHandler QueryResultValue;
-        public event QueryDisplayTextEventHandler QueryDisplayText;
         internal object RaiseQueryResultValue(object s, object v) { var a = new QueryResultValueEventArgs { Value = v }; QueryResultValue?.Invoke(s, a); return a.Value; }
-        internal string RaiseQueryDisplayText(object s, object v, string t) { var a = new QueryDisplayTextEventArgs(v, t); QueryDisplayText?.Invoke(s, a); return a.DisplayText; }
-        public override BaseEdit CreateEditor() => new PopupContainerEdit();
+        protected internal override BaseEdit CreateEditor() => new PopupContainerEdit();
     }
 }
