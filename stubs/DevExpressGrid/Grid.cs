@@ -19,7 +19,7 @@ namespace DevExpress.XtraGrid
     public class GridControl : UserControl, ISupportInitialize
     {
         public const int InvalidRowHandle = int.MinValue, NewItemRowHandle = int.MinValue + 1, AutoFilterRowHandle = int.MinValue + 2;
-        internal readonly DataGridView Table = new DataGridView { Dock = DockStyle.Fill, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersWidth = 24, SelectionMode = DataGridViewSelectionMode.RowHeaderSelect };
+        internal readonly GridTable Table = new GridTable { Dock = DockStyle.Fill, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersWidth = 24, SelectionMode = DataGridViewSelectionMode.RowHeaderSelect };
         internal readonly DataGridView Footer = new DataGridView { Dock = DockStyle.Bottom, Height = 24, ReadOnly = true, ColumnHeadersVisible = false, RowHeadersWidth = 24, AllowUserToAddRows = false, Visible = false, ScrollBars = ScrollBars.None };
         internal readonly TextBox FindBox = new TextBox { Dock = DockStyle.Top, Visible = false };
         readonly Panel navPanel = new Panel { Dock = DockStyle.Bottom, Height = 24, Visible = false };
@@ -29,14 +29,15 @@ namespace DevExpress.XtraGrid
         public GridControl()
         {
             Controls.Add(Table); Controls.Add(FindBox); Controls.Add(Footer); Controls.Add(navPanel);
-            foreach (var t in new[] { ">|", ">", "<", "|<" })
+            foreach (var t in new[] { "-", "+", ">|", ">", "<", "|<" })
             {
-                var b = new Button { Text = t, Dock = DockStyle.Left, Width = 28 }; navPanel.Controls.Add(b);
-                b.Click += (s, e) => { if (FocusedView is ColumnView v) { if (t == "|<") v.MoveFirst(); else if (t == "<") v.MovePrev(); else if (t == ">") v.MoveNext(); else v.MoveLast(); } };
+                var b = new Button { Text = t, Dock = DockStyle.Left, Width = 28, Tag = t }; navPanel.Controls.Add(b);
+                b.Click += (s, e) => { if (FocusedView is ColumnView v) { if (t == "|<") v.MoveFirst(); else if (t == "<") v.MovePrev(); else if (t == ">") v.MoveNext(); else if (t == ">|") v.MoveLast(); else if (t == "+") v.AddNewRow(); else v.DeleteSelectedRows(); } };
             }
             navPanel.Controls.Add(navLabel); navLabel.BringToFront();
             FindBox.TextChanged += (s, e) => (MainView as ColumnView)?.ApplyFindFilter(FindBox.Text);
-            Table.CurrentCellChanged += (s, e) => View?.UiCurrentCell();
+            Table.CurrentCellChanged += (s, e) => { if (!Table.Rebinding) View?.UiCurrentCell(); };
+            Table.Rebound = () => View?.ShowFocus();
             Table.CellBeginEdit += (s, e) => { if (View != null && !View.UiBeginEdit(e.RowIndex, e.ColumnIndex)) e.Cancel = true; };
             Table.EditingControlShowing += (s, e) => View?.UiShownEditor();
             Table.CellEndEdit += (s, e) => View?.UiEdited(e.RowIndex, e.ColumnIndex);
@@ -45,10 +46,19 @@ namespace DevExpress.XtraGrid
             Table.DataError += (s, e) => e.ThrowException = false;
             Table.ColumnHeaderMouseClick += (s, e) => View?.UiHeaderClick(e.ColumnIndex, e);
             Table.ColumnWidthChanged += (s, e) => View?.UiColumnWidth(e.Column.Index, e.Column.Width);
-            Table.CellMouseClick += (s, e) => { if (e.RowIndex >= 0) View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e)); };
+            bool wasCurrent = false;
+            Table.CellMouseDown += (s, e) => wasCurrent = Table.CurrentCell != null && Table.CurrentCell.RowIndex == e.RowIndex && Table.CurrentCell.ColumnIndex == e.ColumnIndex;
+            Table.CellMouseClick += (s, e) =>
+            {
+                if (e.RowIndex < 0) return;
+                View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e));
+                if (wasCurrent && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
+            };
             Table.Click += (s, e) => View?.RaiseClick();
             Table.DoubleClick += (s, e) => View?.RaiseDoubleClick();
-            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Delete && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows == DefaultBoolean.True && !Table.IsCurrentCellInEditMode) v.DeleteSelectedRows(); };
+            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
+            Footer.DefaultCellStyle.SelectionBackColor = Footer.DefaultCellStyle.BackColor = SystemColors.Control;
+            Footer.DefaultCellStyle.SelectionForeColor = SystemColors.ControlText;
             Table.KeyUp += (s, e) => View?.RaiseKeyUp(e);
             Table.KeyPress += (s, e) => View?.RaiseKeyPress(e);
             Table.MouseDown += (s, e) => View?.RaiseMouse(0, Outer(e));
@@ -78,8 +88,11 @@ namespace DevExpress.XtraGrid
         public bool IsPrintingAvailable => true;
         public new ControlCollection Controls => base.Controls;
 
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); View?.EnsureRows(); }
         internal void UpdateNavigator(int pos, int count)
         {
+            foreach (Control b in navPanel.Controls) if (b.Tag is string t && (t == "+" || t == "-"))
+                    b.Visible = View != null && View.OptionsBehavior.Editable && (t == "+" ? EmbeddedNavigator.Buttons.Append.Visible && View.OptionsBehavior.AllowAddRows != DefaultBoolean.False : EmbeddedNavigator.Buttons.Remove.Visible && View.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False);
             var fmt = string.IsNullOrEmpty(EmbeddedNavigator.TextStringFormat) ? "{0} / {1}" : EmbeddedNavigator.TextStringFormat;
             navLabel.Text = string.Format(fmt, pos + 1, count);
         }
@@ -103,6 +116,13 @@ namespace DevExpress.XtraGrid
         public void ExportToRtf(string path) => mainView?.ExportToRtf(path);
 
         public class ViewRepository : List<BaseView> { internal ViewRepository() { } public void AddRange(BaseView[] views) => base.AddRange(views); }
+    }
+
+    // Mono's grid moves its current cell to the first one when its binding context changes; the view keeps its own focus
+    internal class GridTable : DataGridView
+    {
+        internal bool Rebinding; internal Action Rebound;
+        protected override void OnBindingContextChanged(EventArgs e) { Rebinding = true; try { base.OnBindingContextChanged(e); } finally { Rebinding = false; } Rebound?.Invoke(); }
     }
 
     public class RepositoryItemList : List<RepositoryItem> { public void AddRange(RepositoryItem[] items) => base.AddRange(items); }

@@ -15,6 +15,8 @@ using DevExpress.Utils;
 using DevExpress.XtraGrid;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraPrinting;
+using DevExpress.XtraEditors;
+using DevExpress.XtraEditors.Repository;
 
 namespace DevExpress.XtraGrid.Views.Base
 {
@@ -88,8 +90,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ExportToDocx(string path, DocxExportOptions o) => ExportToDocx(path);
     }
 
-    public class ViewAppearances
+    public class ViewAppearances : IEnumerable
     {
+        public IEnumerator GetEnumerator() => GetType().GetProperties().Where(p => p.PropertyType == typeof(AppearanceObject)).Select(p => p.GetValue(this)).GetEnumerator();
         AppearanceObject A(ref AppearanceObject a) => a ?? (a = new AppearanceObject());
         AppearanceObject row, evenRow, oddRow, focusedRow, focusedCell, selectedRow, headerPanel, footerPanel, groupRow, groupPanel, groupFooter, filterPanel, preview, empty, viewCaption, bandPanel, headerFilterButton, headerArea,
             hideSelectionRow, rowHeaderArea, headerGroupLine, filterHeaderArea, fieldValue, fieldHeader, dataHeaderArea, customTotalCell, columnHeaderArea, cell, card, fieldCaption, fieldValueTotal, grandTotalCell, totalCell, lines, topNewRow, evenRow2, detailTip, groupButton, cardCaption, focusedCardCaption, seriesBack;
@@ -140,9 +143,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ActiveFilterEnabled { get; set; } = true;
         public string ActiveFilterString { get => activeFilter; set { activeFilter = value ?? ""; RefreshData(); } }
         public string FindFilterText => findText;
-        public object EditingValue { get; set; }
-        public Control ActiveEditor => GridControl?.Table.EditingControl;
-        public bool IsEditing => GridControl?.Table.IsCurrentCellInEditMode == true;
+        public object EditingValue { get => editor != null ? editor.EditValue : Shown?.EditingControl?.Text; set { if (editor != null) editor.EditValue = value; } }
+        public BaseEdit ActiveEditor => editor;
+        public bool IsEditing => editor != null || GridControl?.Table.IsCurrentCellInEditMode == true;
         public ScrollVisibility HorzScrollVisibility { get; set; }
         public ScrollVisibility VertScrollVisibility { get; set; }
 
@@ -312,10 +315,10 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             string s;
             var f = c.DisplayFormat;
-            if (v == null || v is DBNull) s = "";
-            else if (f != null && !string.IsNullOrEmpty(f.FormatString) && v is IFormattable fm)
-            { try { s = f.FormatString.Contains("{") ? string.Format(f.FormatString, v) : fm.ToString(f.FormatString, CultureInfo.CurrentCulture); } catch (FormatException) { s = v.ToString(); } }
-            else s = v is bool b ? (b ? "True" : "False") : v.ToString();
+            if (v != null && !(v is DBNull) && !string.IsNullOrEmpty(f.FormatString)) { try { s = f.GetDisplayText(v); } catch (FormatException) { s = v.ToString(); } }
+            else if (c.ColumnEdit != null) s = c.ColumnEdit.GetDisplayText(v);
+            else if (v == null || v is DBNull) s = "";
+            else s = v.ToString();
             if (CustomColumnDisplayText != null) { var e = new CustomColumnDisplayTextEventArgs(c, v, s, listIndex); CustomColumnDisplayText(this, e); s = e.DisplayText; }
             return s;
         }
@@ -507,9 +510,38 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ShowUnboundExpressionEditor(GridColumn c) { }
 
         // ---- editor
-        public void ShowEditor() { var t = Shown; if (t != null && t.CurrentCell != null) { var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e); if (!e.Cancel) t.BeginEdit(true); } }
-        public void HideEditor() { var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.CancelEdit(); t?.EndEdit(); }
-        public bool PostEditor() { var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.EndEdit(); return true; }
+        public void ShowEditor() { var t = Shown; if (t != null && t.CurrentCell != null && !t.CurrentCell.ReadOnly) t.BeginEdit(true); }
+        public void HideEditor() { CloseInplace(false); var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.CancelEdit(); t?.EndEdit(); }
+        public bool PostEditor() { CloseInplace(true); var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.EndEdit(); return true; }
+        // a column with a repository item edits in that item's editor, placed over the cell
+        BaseEdit editor; int edRow; GridColumn edCol;
+        bool ShowInplace(int r, int k)
+        {
+            var t = Shown; var c = shownCols[k];
+            if (c.ColumnEdit == null || c.ColumnEdit is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
+            CloseInplace(true);
+            var ed = c.ColumnEdit.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
+            ed.EditValue = v is DBNull ? null : v; var rc = t.GetCellDisplayRectangle(k, r, false); rc.Offset(t.Location); ed.Bounds = rc; ed.RightToLeft = t.RightToLeft;
+            editor = ed; edRow = r; edCol = c;
+            ed.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab) { CloseInplace(true); e.Handled = true; } else if (e.KeyCode == Keys.Escape) { CloseInplace(false); e.Handled = true; } };
+            ed.Leave += (s, e) => { if (editor == ed && !ed.ContainsFocus) CloseInplace(true); };
+            GridControl.Controls.Add(ed); ed.BringToFront(); ed.Focus();
+            ShownEditor?.Invoke(this, EventArgs.Empty);
+            return true;
+        }
+        void CloseInplace(bool post)
+        {
+            var ed = editor; if (ed == null) return;
+            editor = null;
+            if (post && !Equals(ed.EditValue, GetRowCellValue(edRow, edCol)))
+            {
+                CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(edRow, edCol, ed.EditValue));
+                try { SetRowCellValue(edRow, edCol, ed.EditValue); } catch (Exception ex) { MessageBox.Show(ex.Message); }
+            }
+            ed.Parent?.Controls.Remove(ed); ed.Dispose();
+            HiddenEditor?.Invoke(this, EventArgs.Empty);
+            Shown?.Focus();
+        }
         public void CloseEditor() => PostEditor();
         public void ShowEditorByKey(KeyEventArgs e) => ShowEditor();
 
@@ -653,8 +685,9 @@ namespace DevExpress.XtraGrid.Views.Base
             f.RowHeadersWidth = t.RowHeadersWidth; f.RowHeadersVisible = t.RowHeadersVisible;
             f.Rows.Clear(); if (vis.Count == 0) return;
             f.Rows.Add(vis.Select(c => (object)string.Join(" ", c.Summary.Select(s => s.GetDisplayText(s.SummaryValue)))).ToArray());
+            f.ClearSelection();
         }
-        void ShowFocus()
+        internal void ShowFocus()
         {
             var t = Shown; if (t == null || showing || focused < 0 || focused >= t.Rows.Count || t.Columns.Count == 0) return;
             showing = true;
@@ -667,6 +700,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var t = Shown; if (t == null || showing || t.CurrentCell == null) return;
             int r = t.CurrentCell.RowIndex, k = t.CurrentCell.ColumnIndex;
             var col = k >= 0 && k < shownCols.Count ? shownCols[k] : null;
+            CloseInplace(true);
             if (col != null && col != focusedColumn) { var p = focusedColumn; focusedColumn = col; FocusedColumnChanged?.Invoke(this, new FocusedColumnChangedEventArgs(p, col)); }
             if (r != focused)
             {
@@ -679,7 +713,7 @@ namespace DevExpress.XtraGrid.Views.Base
         internal bool UiBeginEdit(int r, int k)
         {
             var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e);
-            if (e.Cancel) return false;
+            if (e.Cancel || ShowInplace(r, k)) return false;
             var t = Shown; var c = k < shownCols.Count ? shownCols[k] : null;
             if (t != null && c != null && !(t.Rows[r].Cells[k] is DataGridViewCheckBoxCell)) { var v = GetRowCellValue(r, c); t.Rows[r].Cells[k].Value = v == null || v is DBNull ? "" : v is IFormattable && ColumnType(c) != typeof(DateTime) ? Convert.ToString(v, CultureInfo.CurrentCulture) : DisplayText(rows[r], c, v); }
             return true;
