@@ -73,19 +73,27 @@ namespace DevExpress.XtraGrid.Columns
         public ShowButtonModeEnum ShowButtonMode { get; set; }
         public ColumnImageOptions ImageOptions { get; } = new ColumnImageOptions();
         public string FilterMode { get; set; }
-        public ColumnFilterInfo FilterInfo { get; set; } = new ColumnFilterInfo();
+        ColumnFilterInfo filterInfo = new ColumnFilterInfo();
+        public ColumnFilterInfo FilterInfo { get => filterInfo; set { filterInfo = value ?? new ColumnFilterInfo(); View?.RefreshData(); } }
         public bool ReadOnly => OptionsColumn.ReadOnly;
         public Type ColumnType => View?.ColumnType(this) ?? typeof(object);
         public string GetCaption() => string.IsNullOrEmpty(Caption) ? FieldName : Caption;
         public string GetTextCaption() => GetCaption();
         public void BestFit() { }
-        public void ClearFilter() { }
+        public void ClearFilter() => FilterInfo = null;
         public int GetBestWidth() => Width;
         void Changed() => View?.LayoutChanged();
         public override string ToString() => GetCaption();
     }
     public class ColumnImageOptions { public StringAlignment Alignment { get; set; } public Size SvgImageSize { get; set; } public Image Image { get; set; } public int ImageIndex { get; set; } = -1; }
-    public class ColumnFilterInfo { public string FilterString { get; set; } = ""; }
+    public enum ColumnFilterType { None, Value, Custom, AutoFilter }
+    public class ColumnFilterInfo
+    {
+        public ColumnFilterInfo() { }
+        public ColumnFilterInfo(string filterString) { FilterString = filterString ?? ""; Type = ColumnFilterType.Custom; }
+        public ColumnFilterInfo(ColumnFilterType type, object value, string filterString, string displayText) { Type = type; Value = value; FilterString = filterString ?? ""; DisplayText = displayText; }
+        public ColumnFilterType Type { get; } public object Value { get; } public string FilterString { get; } = ""; public string DisplayText { get; }
+    }
 
     public class GridColumnSummaryItemCollection : List<GridSummaryItem>
     {

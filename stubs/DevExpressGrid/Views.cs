@@ -81,6 +81,10 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ExportToXls(string path) => Exporter.Write(path, Snapshot(), "xls");
         public void ExportToXls(string path, XlsExportOptions o) => ExportToXls(path);
         public void ExportToPdf(string path) => Exporter.Write(path, Snapshot(), "pdf");
+        public void ExportToPdf(string path, PdfExportOptions o) => ExportToPdf(path);
+        public void ExportToHtml(string path, HtmlExportOptions o) => ExportToHtml(path);
+        public void ExportToCsv(string path, CsvExportOptions o) => ExportToCsv(path);
+        public void ExportToText(string path, TextExportOptions o) => ExportToText(path);
         public void ExportToHtml(string path) => Exporter.Write(path, Snapshot(), "html");
         public void ExportToMht(string path) => Exporter.Write(path, Snapshot(), "html");
         public void ExportToCsv(string path) => Exporter.Write(path, Snapshot(), "csv");
@@ -232,13 +236,19 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             Func<int, bool> f = i => true;
             if (CustomRowFilter != null) { var prev = f; f = i => { var e = new RowFilterEventArgs(i); CustomRowFilter(this, e); return e.Handled ? e.Visible : prev(i); }; }
-            if (ActiveFilterEnabled && !string.IsNullOrWhiteSpace(activeFilter))
+            var crit = string.Join(" AND ", new[] { ActiveFilterEnabled ? activeFilter : "" }.Concat(Columns.Select(c => c.FilterInfo.FilterString)).Where(x => !string.IsNullOrWhiteSpace(x)).Select(x => "(" + Criteria.ToExpression(x) + ")"));
+            if (crit.Length > 0)
             {
-                var t = new DataTable(); var cols = Columns.Where(c => !string.IsNullOrEmpty(c.FieldName) && !t.Columns.Contains(c.FieldName)).ToList();
-                foreach (var c in cols) t.Columns.Add(c.FieldName, ColumnType(c));
-                t.Columns.Add("__pass", typeof(bool), Criteria.ToExpression(activeFilter));
+                var t = new DataTable(); var cols = new List<GridColumn>();
+                foreach (var c in Columns) if (!string.IsNullOrEmpty(c.FieldName) && !t.Columns.Contains(c.FieldName)) { t.Columns.Add(c.FieldName, ColumnType(c)); cols.Add(c); }
+                try { t.Columns.Add("__pass", typeof(bool), crit); } catch (Exception) { return f; }
                 var prev = f;
-                f = i => { if (!prev(i)) return false; var r = t.NewRow(); foreach (var c in cols) { var v = ListValue(i, c); try { r[c.FieldName] = v ?? DBNull.Value; } catch (Exception) { } } t.Rows.Add(r); var ok = r["__pass"] is true; t.Rows.Clear(); return ok; };
+                f = i =>
+                {
+                    if (!prev(i)) return false;
+                    var r = t.NewRow(); foreach (var c in cols) { var v = ListValue(i, c); try { r[c.FieldName] = v ?? DBNull.Value; } catch (Exception) { } }
+                    try { t.Rows.Add(r); return r["__pass"] is true; } catch (Exception) { return true; } finally { t.Rows.Clear(); }
+                };
             }
             if (!string.IsNullOrEmpty(findText))
             {
@@ -261,7 +271,16 @@ namespace DevExpress.XtraGrid.Views.Base
             var p = Prop(c.FieldName); if (p == null) return typeof(object);
             return Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType;
         }
-        PropertyDescriptor Prop(string field) { if (string.IsNullOrEmpty(field)) return null; if (props == null && list != null) props = ListBindingHelper.GetListItemProperties(list); return props?.Find(field, true); }
+        readonly Dictionary<string, PropertyDescriptor> propCache = new Dictionary<string, PropertyDescriptor>();
+        PropertyDescriptorCollection propsOf;
+        PropertyDescriptor Prop(string field)
+        {
+            if (string.IsNullOrEmpty(field)) return null;
+            if (props == null && list != null) props = ListBindingHelper.GetListItemProperties(list);
+            if (props != propsOf) { propCache.Clear(); propsOf = props; }
+            if (!propCache.TryGetValue(field, out var p)) propCache[field] = p = props?.Find(field, true);
+            return p;
+        }
         static object Key(object item) => item is DataRowView v ? v.Row : item;
 
         internal object ListValue(int listIndex, GridColumn c) => c == null ? null : ListValue(listIndex, c.FieldName, c);
@@ -299,6 +318,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public DataRow GetDataRow(int h) => (GetRow(h) as DataRowView)?.Row;
         public object GetFocusedRow() => GetRow(FocusedRowHandle);
         public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
+        public int GetFocusedDataSourceRowIndex() => GetDataSourceRowIndex(FocusedRowHandle);
         public object GetRowCellValue(int h, GridColumn c) => ListValue(ListIndex(h), c);
         public object GetRowCellValue(int h, string field) => ListValue(ListIndex(h), field, Col(field));
         public object GetListSourceRowCellValue(int listIndex, string field) { EnsureRows(); return ListValue(listIndex, field, Col(field)); }
@@ -488,7 +508,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumn GetVisibleColumn(int i) { var v = VisibleColumnsInOrder(); return i >= 0 && i < v.Count ? v[i] : null; }
         public void ClearSorting() { foreach (var c in Columns) c.SortOrderSilent(ColumnSortOrder.None); RefreshData(); }
         public void ClearGrouping() { foreach (var c in Columns) c.GroupIndex = -1; RefreshData(); }
-        public void ClearColumnsFilter() { activeFilter = ""; RefreshData(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); }
+        public void ClearColumnsFilter() { activeFilter = ""; foreach (var c in Columns) c.FilterInfo = new ColumnFilterInfo(); RefreshData(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); }
         public void ApplyColumnsFilter() { RefreshData(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); }
         public void ApplyFindFilter(string text) { findText = text ?? ""; RefreshData(); }
         public void ShowFindPanel() { if (GridControl != null) GridControl.FindBox.Visible = true; }
@@ -639,8 +659,12 @@ namespace DevExpress.XtraGrid.Views.Base
                     }
                 }
                 t.Rows.Clear();
-                if (t.Columns.Count > 0 && rows.Count > 0) t.Rows.Add(rows.Count);
-                for (int h = 0; h < rows.Count; h++) FillRow(t, h);
+                if (t.Columns.Count > 0 && rows.Count > 0)
+                {
+                    var all = new DataGridViewRow[rows.Count];
+                    for (int h = 0; h < rows.Count; h++) { all[h] = new DataGridViewRow(); all[h].CreateCells(t); FillRow(all[h], h); }
+                    t.Rows.AddRange(all);
+                }
                 if (focused >= 0 && focused < t.Rows.Count && t.Columns.Count > 0) { int ci = Math.Max(0, shownCols.IndexOf(FocusedColumn)); try { t.CurrentCell = t.Rows[focused].Cells[ci]; } catch (Exception) { } }
                 t.RowHeadersVisible = !(this is Views.Grid.GridView gv) || gv.OptionsView.ShowIndicator;
                 t.ColumnHeadersVisible = !(this is Views.Grid.GridView gv2) || gv2.OptionsView.ShowColumnHeaders;
@@ -651,9 +675,9 @@ namespace DevExpress.XtraGrid.Views.Base
             SyncFooter();
             GridControl.UpdateNavigator(focused, rows.Count);
         }
-        void FillRow(DataGridView t, int h)
+        void FillRow(DataGridViewRow r, int h)
         {
-            var r = t.Rows[h]; var li = rows[h];
+            var li = rows[h];
             for (int k = 0; k < shownCols.Count && k < r.Cells.Count; k++)
             {
                 var c = shownCols[k]; var v = ListValue(li, c);
@@ -668,7 +692,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var t = Shown; if (t == null || showing) return;
             if (h == GridControl.NewItemRowHandle) h = focused;
             if (h < 0 || h >= t.Rows.Count || h >= rows.Count) return;
-            showing = true; try { FillRow(t, h); } finally { showing = false; }
+            showing = true; try { FillRow(t.Rows[h], h); } finally { showing = false; }
             SyncFooter();
         }
         internal void SyncFooter()
@@ -768,6 +792,7 @@ namespace DevExpress.XtraGrid.Views.Base
             s = System.Text.RegularExpressions.Regex.Replace(s, @"StartsWith\(\s*(\[[^\]]+\])\s*,\s*'([^']*)'\s*\)", "$1 LIKE '$2%'", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             s = System.Text.RegularExpressions.Regex.Replace(s, @"EndsWith\(\s*(\[[^\]]+\])\s*,\s*'([^']*)'\s*\)", "$1 LIKE '%$2'", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             s = System.Text.RegularExpressions.Regex.Replace(s, @"(\[[^\]]+\])\s+Is\s+Null", "$1 IS NULL", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            s = System.Text.RegularExpressions.Regex.Replace(s, @"Trim\(\s*(\[[^\]]+\])\s*\)", "TRIM(CONVERT($1, 'System.String'))", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             return s.Replace("==", "=").Replace("!=", "<>").Replace("#", "#");
         }
     }
