@@ -21,8 +21,10 @@ namespace DevExpress.XtraPrinting
         public static (string[] cols, List<object[]> rows) Read(object ds, string member = "")
         {
             if (ds == null) return (new string[0], new List<object[]>());
-            var list = ListBindingHelper.GetList(ds, member ?? "") as IEnumerable;
-            var props = ListBindingHelper.GetListItemProperties(ds, member ?? "", null);
+            if (ds is DataSet set && string.IsNullOrEmpty(member)) ds = set.Tables.Count > 0 ? set.Tables[0] : null;
+            var list = ds == null ? null : ListBindingHelper.GetList(ds, member ?? "") as IEnumerable;
+            if (list == null) return (new string[0], new List<object[]>());
+            var props = ListBindingHelper.GetListItemProperties(list);
             var ps = props.Cast<PropertyDescriptor>().ToList();
             var rows = new List<object[]>();
             if (list != null) foreach (var item in list) rows.Add(ps.Select(p => { try { return p.GetValue(item); } catch (Exception) { return null; } }).ToArray());
@@ -43,7 +45,12 @@ namespace DevExpress.XtraPivotGrid
     {
         public static FormatInfo DefaultDecimalFormat { get; } = new FormatInfo();
         public string FieldName { get; set; } = ""; public string Caption { get; set; } = ""; public string Name { get; set; }
-        public PivotArea Area { get; set; } = PivotArea.FilterArea; public int AreaIndex { get; set; } = -1; public bool Visible { get; set; } = true; public int Width { get; set; } = 100;
+        PivotArea area = PivotArea.FilterArea; int areaIndex = -1; bool visible = true;
+        internal PivotGridControl Owner;
+        public PivotArea Area { get => area; set { area = value; Owner?.FieldChanged(); } }
+        public int AreaIndex { get => areaIndex; set { areaIndex = value; Owner?.FieldChanged(); } }
+        public bool Visible { get => visible; set { visible = value; Owner?.FieldChanged(); } }
+        public int Width { get; set; } = 100;
         public PivotSummaryType SummaryType { get; set; } = PivotSummaryType.Sum; public PivotGroupInterval GroupInterval { get; set; } public UnboundColumnType UnboundType { get; set; } public string UnboundExpression { get; set; }
         public FormatInfo ValueFormat { get; } = new FormatInfo(); public FormatInfo CellFormat { get; } = new FormatInfo(); public FormatInfo TotalValueFormat { get; } = new FormatInfo(); public FormatInfo GrandTotalCellFormat { get; } = new FormatInfo();
         public PivotGridFieldOptions Options { get; } = new PivotGridFieldOptions(); public object Tag { get; set; }
@@ -58,9 +65,9 @@ namespace DevExpress.XtraPivotGrid
     public class PivotGridFieldCollection : List<PivotGridField>
     {
         readonly PivotGridControl owner; internal PivotGridFieldCollection(PivotGridControl o) { owner = o; }
-        public new void Add(PivotGridField f) { base.Add(f); owner.RefreshData(); }
+        public new void Add(PivotGridField f) { f.Owner = owner; base.Add(f); owner.RefreshData(); }
         public PivotGridField Add(string field, PivotArea area) { var f = new PivotGridField(field, area); Add(f); return f; }
-        public void AddRange(PivotGridField[] f) { base.AddRange(f); owner.RefreshData(); }
+        public void AddRange(PivotGridField[] f) { foreach (var x in f) x.Owner = owner; base.AddRange(f); owner.RefreshData(); }
         public new void Clear() { base.Clear(); owner.RefreshData(); }
         public PivotGridField this[string name] => this.FirstOrDefault(f => f.FieldName == name || f.Name == name);
     }
@@ -96,9 +103,11 @@ namespace DevExpress.XtraPivotGrid
         public string VisualStyle { get; set; }
         public bool IsPrintingAvailable => true;
         public void BeginInit() { } public void EndInit() => RefreshData();
-        public void BeginUpdate() { } public void EndUpdate() => RefreshData();
+        int updating;
+        internal void FieldChanged() { if (updating == 0) RefreshData(); }
+        public void BeginUpdate() => updating++; public void EndUpdate() { updating = Math.Max(0, updating - 1); RefreshData(); }
         public void SetDataSourceAsync(object ds) => DataSource = ds;
-        public void RetrieveFields() { Fields.Clear(); foreach (var c in Rows.Read(dataSource, DataMember).cols) ((List<PivotGridField>)Fields).Add(new PivotGridField(c, PivotArea.FilterArea)); RefreshData(); }
+        public void RetrieveFields() { updating++; Fields.Clear(); foreach (var c in Rows.Read(dataSource, DataMember).cols) Fields.Add(new PivotGridField(c, PivotArea.FilterArea)); updating--; RefreshData(); }
         public void ShowUnboundExpressionEditor(PivotGridField f) { }
         public void BestFit() => table.AutoResizeColumns();
         public void ShowCustomization() => FieldMenu(table.ContextMenuStrip);
@@ -141,6 +150,7 @@ namespace DevExpress.XtraPivotGrid
         }
         public void RefreshData()
         {
+            if (updating > 0) return;
             var (cols, rows) = Compute();
             table.Columns.Clear();
             foreach (var c in cols) table.Columns.Add(c, c);
@@ -170,7 +180,7 @@ namespace DevExpress.XtraPivotGrid
             }
             filter = (string)d.Root.Attribute("Filter") ?? ""; RefreshData();
         }
-        void base_Add(PivotGridField f) => ((List<PivotGridField>)Fields).Add(f);
+        void base_Add(PivotGridField f) => Fields.Add(f);
         public void SaveLayoutToXml(string path) => Layout().Save(path);
         public void SaveLayoutToXml(string path, object o) => SaveLayoutToXml(path);
         public void SaveLayoutToStream(Stream s) => Layout().Save(s);
@@ -345,7 +355,8 @@ namespace DevExpress.DashboardCommon
     {
         XDocument xml;
         public string Title { get; set; }
-        public List<string> DataSourceNames => xml?.Descendants().Where(e => e.Name.LocalName.EndsWith("DataSource")).Select(e => (string)e.Attribute("ComponentName") ?? (string)e.Attribute("Name")).Where(n => n != null).Distinct().ToList() ?? new List<string>();
+        internal List<(string name, string component)> DataSources => xml?.Descendants().Where(e => e.Name.LocalName.EndsWith("DataSource") && (e.Attribute("Name") != null || e.Attribute("ComponentName") != null))
+            .Select(e => ((string)e.Attribute("Name") ?? (string)e.Attribute("ComponentName"), (string)e.Attribute("ComponentName") ?? (string)e.Attribute("Name"))).Distinct().ToList() ?? new List<(string, string)>();
         internal event EventHandler Loaded;
         public void LoadFromXml(Stream s) { xml = XDocument.Load(s); Title = (string)xml.Root?.Element("Title")?.Attribute("Text") ?? Title; Loaded?.Invoke(this, EventArgs.Empty); }
         public void LoadFromXml(string path) { using (var s = File.OpenRead(path)) LoadFromXml(s); }
@@ -377,9 +388,9 @@ namespace DevExpress.DashboardWin
         public void ReloadData()
         {
             tabs.TabPages.Clear(); if (dashboard == null) return;
-            foreach (var name in dashboard.DataSourceNames)
+            foreach (var (name, component) in dashboard.DataSources)
             {
-                var e = new DataLoadingEventArgs(name, name); DataLoading?.Invoke(this, e);
+                var e = new DataLoadingEventArgs(name, component); DataLoading?.Invoke(this, e);
                 var page = new TabPage(name); var g = new DataGridView { Dock = DockStyle.Fill, ReadOnly = true, AllowUserToAddRows = false };
                 var (cols, rows) = Rows.Read(e.Data);
                 foreach (var c in cols) g.Columns.Add(c, c);
