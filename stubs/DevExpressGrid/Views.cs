@@ -15,6 +15,8 @@ using DevExpress.Utils;
 using DevExpress.XtraGrid;
 using DevExpress.XtraGrid.Columns;
 using DevExpress.XtraPrinting;
+using DevExpress.XtraEditors;
+using DevExpress.XtraEditors.Repository;
 
 namespace DevExpress.XtraGrid.Views.Base
 {
@@ -79,6 +81,10 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ExportToXls(string path) => Exporter.Write(path, Snapshot(), "xls");
         public void ExportToXls(string path, XlsExportOptions o) => ExportToXls(path);
         public void ExportToPdf(string path) => Exporter.Write(path, Snapshot(), "pdf");
+        public void ExportToPdf(string path, PdfExportOptions o) => ExportToPdf(path);
+        public void ExportToHtml(string path, HtmlExportOptions o) => ExportToHtml(path);
+        public void ExportToCsv(string path, CsvExportOptions o) => ExportToCsv(path);
+        public void ExportToText(string path, TextExportOptions o) => ExportToText(path);
         public void ExportToHtml(string path) => Exporter.Write(path, Snapshot(), "html");
         public void ExportToMht(string path) => Exporter.Write(path, Snapshot(), "html");
         public void ExportToCsv(string path) => Exporter.Write(path, Snapshot(), "csv");
@@ -88,8 +94,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ExportToDocx(string path, DocxExportOptions o) => ExportToDocx(path);
     }
 
-    public class ViewAppearances
+    public class ViewAppearances : IEnumerable
     {
+        public IEnumerator GetEnumerator() => GetType().GetProperties().Where(p => p.PropertyType == typeof(AppearanceObject)).Select(p => p.GetValue(this)).GetEnumerator();
         AppearanceObject A(ref AppearanceObject a) => a ?? (a = new AppearanceObject());
         AppearanceObject row, evenRow, oddRow, focusedRow, focusedCell, selectedRow, headerPanel, footerPanel, groupRow, groupPanel, groupFooter, filterPanel, preview, empty, viewCaption, bandPanel, headerFilterButton, headerArea,
             hideSelectionRow, rowHeaderArea, headerGroupLine, filterHeaderArea, fieldValue, fieldHeader, dataHeaderArea, customTotalCell, columnHeaderArea, cell, card, fieldCaption, fieldValueTotal, grandTotalCell, totalCell, lines, topNewRow, evenRow2, detailTip, groupButton, cardCaption, focusedCardCaption, seriesBack;
@@ -140,9 +147,9 @@ namespace DevExpress.XtraGrid.Views.Base
         public bool ActiveFilterEnabled { get; set; } = true;
         public string ActiveFilterString { get => activeFilter; set { activeFilter = value ?? ""; RefreshData(); } }
         public string FindFilterText => findText;
-        public object EditingValue { get; set; }
-        public Control ActiveEditor => GridControl?.Table.EditingControl;
-        public bool IsEditing => GridControl?.Table.IsCurrentCellInEditMode == true;
+        public object EditingValue { get => editor != null ? editor.EditValue : Shown?.EditingControl?.Text; set { if (editor != null) editor.EditValue = value; } }
+        public BaseEdit ActiveEditor => editor;
+        public bool IsEditing => editor != null || GridControl?.Table.IsCurrentCellInEditMode == true;
         public ScrollVisibility HorzScrollVisibility { get; set; }
         public ScrollVisibility VertScrollVisibility { get; set; }
 
@@ -229,13 +236,19 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             Func<int, bool> f = i => true;
             if (CustomRowFilter != null) { var prev = f; f = i => { var e = new RowFilterEventArgs(i); CustomRowFilter(this, e); return e.Handled ? e.Visible : prev(i); }; }
-            if (ActiveFilterEnabled && !string.IsNullOrWhiteSpace(activeFilter))
+            var crit = string.Join(" AND ", new[] { ActiveFilterEnabled ? activeFilter : "" }.Concat(Columns.Select(c => c.FilterInfo.FilterString)).Where(x => !string.IsNullOrWhiteSpace(x)).Select(x => "(" + Criteria.ToExpression(x) + ")"));
+            if (crit.Length > 0)
             {
-                var t = new DataTable(); var cols = Columns.Where(c => !string.IsNullOrEmpty(c.FieldName) && !t.Columns.Contains(c.FieldName)).ToList();
-                foreach (var c in cols) t.Columns.Add(c.FieldName, ColumnType(c));
-                t.Columns.Add("__pass", typeof(bool), Criteria.ToExpression(activeFilter));
+                var t = new DataTable(); var cols = new List<GridColumn>();
+                foreach (var c in Columns) if (!string.IsNullOrEmpty(c.FieldName) && !t.Columns.Contains(c.FieldName)) { t.Columns.Add(c.FieldName, ColumnType(c)); cols.Add(c); }
+                try { t.Columns.Add("__pass", typeof(bool), crit); } catch (Exception) { return f; }
                 var prev = f;
-                f = i => { if (!prev(i)) return false; var r = t.NewRow(); foreach (var c in cols) { var v = ListValue(i, c); try { r[c.FieldName] = v ?? DBNull.Value; } catch (Exception) { } } t.Rows.Add(r); var ok = r["__pass"] is true; t.Rows.Clear(); return ok; };
+                f = i =>
+                {
+                    if (!prev(i)) return false;
+                    var r = t.NewRow(); foreach (var c in cols) { var v = ListValue(i, c); try { r[c.FieldName] = v ?? DBNull.Value; } catch (Exception) { } }
+                    try { t.Rows.Add(r); return r["__pass"] is true; } catch (Exception) { return true; } finally { t.Rows.Clear(); }
+                };
             }
             if (!string.IsNullOrEmpty(findText))
             {
@@ -258,7 +271,16 @@ namespace DevExpress.XtraGrid.Views.Base
             var p = Prop(c.FieldName); if (p == null) return typeof(object);
             return Nullable.GetUnderlyingType(p.PropertyType) ?? p.PropertyType;
         }
-        PropertyDescriptor Prop(string field) { if (string.IsNullOrEmpty(field)) return null; if (props == null && list != null) props = ListBindingHelper.GetListItemProperties(list); return props?.Find(field, true); }
+        readonly Dictionary<string, PropertyDescriptor> propCache = new Dictionary<string, PropertyDescriptor>();
+        PropertyDescriptorCollection propsOf;
+        PropertyDescriptor Prop(string field)
+        {
+            if (string.IsNullOrEmpty(field)) return null;
+            if (props == null && list != null) props = ListBindingHelper.GetListItemProperties(list);
+            if (props != propsOf) { propCache.Clear(); propsOf = props; }
+            if (!propCache.TryGetValue(field, out var p)) propCache[field] = p = props?.Find(field, true);
+            return p;
+        }
         static object Key(object item) => item is DataRowView v ? v.Row : item;
 
         internal object ListValue(int listIndex, GridColumn c) => c == null ? null : ListValue(listIndex, c.FieldName, c);
@@ -296,6 +318,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public DataRow GetDataRow(int h) => (GetRow(h) as DataRowView)?.Row;
         public object GetFocusedRow() => GetRow(FocusedRowHandle);
         public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
+        public int GetFocusedDataSourceRowIndex() => GetDataSourceRowIndex(FocusedRowHandle);
         public object GetRowCellValue(int h, GridColumn c) => ListValue(ListIndex(h), c);
         public object GetRowCellValue(int h, string field) => ListValue(ListIndex(h), field, Col(field));
         public object GetListSourceRowCellValue(int listIndex, string field) { EnsureRows(); return ListValue(listIndex, field, Col(field)); }
@@ -312,10 +335,10 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             string s;
             var f = c.DisplayFormat;
-            if (v == null || v is DBNull) s = "";
-            else if (f != null && !string.IsNullOrEmpty(f.FormatString) && v is IFormattable fm)
-            { try { s = f.FormatString.Contains("{") ? string.Format(f.FormatString, v) : fm.ToString(f.FormatString, CultureInfo.CurrentCulture); } catch (FormatException) { s = v.ToString(); } }
-            else s = v is bool b ? (b ? "True" : "False") : v.ToString();
+            if (v != null && !(v is DBNull) && !string.IsNullOrEmpty(f.FormatString)) { try { s = f.GetDisplayText(v); } catch (FormatException) { s = v.ToString(); } }
+            else if (c.ColumnEdit != null) s = c.ColumnEdit.GetDisplayText(v);
+            else if (v == null || v is DBNull) s = "";
+            else s = v.ToString();
             if (CustomColumnDisplayText != null) { var e = new CustomColumnDisplayTextEventArgs(c, v, s, listIndex); CustomColumnDisplayText(this, e); s = e.DisplayText; }
             return s;
         }
@@ -485,7 +508,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public GridColumn GetVisibleColumn(int i) { var v = VisibleColumnsInOrder(); return i >= 0 && i < v.Count ? v[i] : null; }
         public void ClearSorting() { foreach (var c in Columns) c.SortOrderSilent(ColumnSortOrder.None); RefreshData(); }
         public void ClearGrouping() { foreach (var c in Columns) c.GroupIndex = -1; RefreshData(); }
-        public void ClearColumnsFilter() { activeFilter = ""; RefreshData(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); }
+        public void ClearColumnsFilter() { activeFilter = ""; foreach (var c in Columns) c.FilterInfo = new ColumnFilterInfo(); RefreshData(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); }
         public void ApplyColumnsFilter() { RefreshData(); ColumnFilterChanged?.Invoke(this, EventArgs.Empty); }
         public void ApplyFindFilter(string text) { findText = text ?? ""; RefreshData(); }
         public void ShowFindPanel() { if (GridControl != null) GridControl.FindBox.Visible = true; }
@@ -507,9 +530,38 @@ namespace DevExpress.XtraGrid.Views.Base
         public void ShowUnboundExpressionEditor(GridColumn c) { }
 
         // ---- editor
-        public void ShowEditor() { var t = Shown; if (t != null && t.CurrentCell != null) { var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e); if (!e.Cancel) t.BeginEdit(true); } }
-        public void HideEditor() { var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.CancelEdit(); t?.EndEdit(); }
-        public bool PostEditor() { var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.EndEdit(); return true; }
+        public void ShowEditor() { var t = Shown; if (t != null && t.CurrentCell != null && !t.CurrentCell.ReadOnly) t.BeginEdit(true); }
+        public void HideEditor() { CloseInplace(false); var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.CancelEdit(); t?.EndEdit(); }
+        public bool PostEditor() { CloseInplace(true); var t = Shown; if (t != null && t.IsCurrentCellInEditMode) t.EndEdit(); return true; }
+        // a column with a repository item edits in that item's editor, placed over the cell
+        BaseEdit editor; int edRow; GridColumn edCol;
+        bool ShowInplace(int r, int k)
+        {
+            var t = Shown; var c = shownCols[k];
+            if (c.ColumnEdit == null || c.ColumnEdit is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
+            CloseInplace(true);
+            var ed = c.ColumnEdit.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
+            ed.EditValue = v is DBNull ? null : v; var rc = t.GetCellDisplayRectangle(k, r, false); rc.Offset(t.Location); ed.Bounds = rc; ed.RightToLeft = t.RightToLeft;
+            editor = ed; edRow = r; edCol = c;
+            ed.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab) { CloseInplace(true); e.Handled = true; } else if (e.KeyCode == Keys.Escape) { CloseInplace(false); e.Handled = true; } };
+            ed.Leave += (s, e) => { if (editor == ed && !ed.ContainsFocus) CloseInplace(true); };
+            GridControl.Controls.Add(ed); ed.BringToFront(); ed.Focus();
+            ShownEditor?.Invoke(this, EventArgs.Empty);
+            return true;
+        }
+        void CloseInplace(bool post)
+        {
+            var ed = editor; if (ed == null) return;
+            editor = null;
+            if (post && !Equals(ed.EditValue, GetRowCellValue(edRow, edCol)))
+            {
+                CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(edRow, edCol, ed.EditValue));
+                try { SetRowCellValue(edRow, edCol, ed.EditValue); } catch (Exception ex) { MessageBox.Show(ex.Message); }
+            }
+            ed.Parent?.Controls.Remove(ed); ed.Dispose();
+            HiddenEditor?.Invoke(this, EventArgs.Empty);
+            Shown?.Focus();
+        }
         public void CloseEditor() => PostEditor();
         public void ShowEditorByKey(KeyEventArgs e) => ShowEditor();
 
@@ -607,8 +659,12 @@ namespace DevExpress.XtraGrid.Views.Base
                     }
                 }
                 t.Rows.Clear();
-                if (t.Columns.Count > 0 && rows.Count > 0) t.Rows.Add(rows.Count);
-                for (int h = 0; h < rows.Count; h++) FillRow(t, h);
+                if (t.Columns.Count > 0 && rows.Count > 0)
+                {
+                    var all = new DataGridViewRow[rows.Count];
+                    for (int h = 0; h < rows.Count; h++) { all[h] = new DataGridViewRow(); all[h].CreateCells(t); FillRow(all[h], h); }
+                    t.Rows.AddRange(all);
+                }
                 if (focused >= 0 && focused < t.Rows.Count && t.Columns.Count > 0) { int ci = Math.Max(0, shownCols.IndexOf(FocusedColumn)); try { t.CurrentCell = t.Rows[focused].Cells[ci]; } catch (Exception) { } }
                 t.RowHeadersVisible = !(this is Views.Grid.GridView gv) || gv.OptionsView.ShowIndicator;
                 t.ColumnHeadersVisible = !(this is Views.Grid.GridView gv2) || gv2.OptionsView.ShowColumnHeaders;
@@ -619,9 +675,9 @@ namespace DevExpress.XtraGrid.Views.Base
             SyncFooter();
             GridControl.UpdateNavigator(focused, rows.Count);
         }
-        void FillRow(DataGridView t, int h)
+        void FillRow(DataGridViewRow r, int h)
         {
-            var r = t.Rows[h]; var li = rows[h];
+            var li = rows[h];
             for (int k = 0; k < shownCols.Count && k < r.Cells.Count; k++)
             {
                 var c = shownCols[k]; var v = ListValue(li, c);
@@ -636,7 +692,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var t = Shown; if (t == null || showing) return;
             if (h == GridControl.NewItemRowHandle) h = focused;
             if (h < 0 || h >= t.Rows.Count || h >= rows.Count) return;
-            showing = true; try { FillRow(t, h); } finally { showing = false; }
+            showing = true; try { FillRow(t.Rows[h], h); } finally { showing = false; }
             SyncFooter();
         }
         internal void SyncFooter()
@@ -653,8 +709,9 @@ namespace DevExpress.XtraGrid.Views.Base
             f.RowHeadersWidth = t.RowHeadersWidth; f.RowHeadersVisible = t.RowHeadersVisible;
             f.Rows.Clear(); if (vis.Count == 0) return;
             f.Rows.Add(vis.Select(c => (object)string.Join(" ", c.Summary.Select(s => s.GetDisplayText(s.SummaryValue)))).ToArray());
+            f.ClearSelection();
         }
-        void ShowFocus()
+        internal void ShowFocus()
         {
             var t = Shown; if (t == null || showing || focused < 0 || focused >= t.Rows.Count || t.Columns.Count == 0) return;
             showing = true;
@@ -667,6 +724,7 @@ namespace DevExpress.XtraGrid.Views.Base
             var t = Shown; if (t == null || showing || t.CurrentCell == null) return;
             int r = t.CurrentCell.RowIndex, k = t.CurrentCell.ColumnIndex;
             var col = k >= 0 && k < shownCols.Count ? shownCols[k] : null;
+            CloseInplace(true);
             if (col != null && col != focusedColumn) { var p = focusedColumn; focusedColumn = col; FocusedColumnChanged?.Invoke(this, new FocusedColumnChangedEventArgs(p, col)); }
             if (r != focused)
             {
@@ -679,7 +737,7 @@ namespace DevExpress.XtraGrid.Views.Base
         internal bool UiBeginEdit(int r, int k)
         {
             var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e);
-            if (e.Cancel) return false;
+            if (e.Cancel || ShowInplace(r, k)) return false;
             var t = Shown; var c = k < shownCols.Count ? shownCols[k] : null;
             if (t != null && c != null && !(t.Rows[r].Cells[k] is DataGridViewCheckBoxCell)) { var v = GetRowCellValue(r, c); t.Rows[r].Cells[k].Value = v == null || v is DBNull ? "" : v is IFormattable && ColumnType(c) != typeof(DateTime) ? Convert.ToString(v, CultureInfo.CurrentCulture) : DisplayText(rows[r], c, v); }
             return true;
@@ -734,6 +792,7 @@ namespace DevExpress.XtraGrid.Views.Base
             s = System.Text.RegularExpressions.Regex.Replace(s, @"StartsWith\(\s*(\[[^\]]+\])\s*,\s*'([^']*)'\s*\)", "$1 LIKE '$2%'", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             s = System.Text.RegularExpressions.Regex.Replace(s, @"EndsWith\(\s*(\[[^\]]+\])\s*,\s*'([^']*)'\s*\)", "$1 LIKE '%$2'", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             s = System.Text.RegularExpressions.Regex.Replace(s, @"(\[[^\]]+\])\s+Is\s+Null", "$1 IS NULL", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            s = System.Text.RegularExpressions.Regex.Replace(s, @"Trim\(\s*(\[[^\]]+\])\s*\)", "TRIM(CONVERT($1, 'System.String'))", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             return s.Replace("==", "=").Replace("!=", "<>").Replace("#", "#");
         }
     }
