@@ -299,9 +299,10 @@ namespace C1.Win.C1FlexGrid
         public object DataSource => drv;
         public int DataIndex => drv == null || grid?.view == null ? -1 : grid.view.Table.Rows.IndexOf(drv.Row);
         public bool Visible { get => visible; set { visible = value; grid?.Changed(); } }
-        public bool IsVisible => visible && !outlineHidden;
+        internal bool filterHidden;
+        public bool IsVisible => visible && !outlineHidden && !filterHidden;
         public int Height { get => height; set { height = value; grid?.Changed(); } }
-        public int HeightDisplay => height < 0 ? grid.Rows.DefaultSize : height;
+        public int HeightDisplay { get { var rs = grid.Rows; int h = height < 0 ? rs.DefaultSize : height; if (rs.MinSize > 0) h = Math.Max(h, rs.MinSize); if (rs.MaxSize > 0) h = Math.Min(h, rs.MaxSize); return h; } }
         public int Top => grid.RowTop(index);
         public int Bottom => Top + HeightDisplay;
         public bool IsNode { get => isNode; set { isNode = value; grid?.Changed(); } }
@@ -336,7 +337,8 @@ namespace C1.Win.C1FlexGrid
         public CellStyle StyleFixedNew { get { if (StyleFixed == null) StyleFixed = new CellStyle(""); return StyleFixed; } }
         public object this[int row] { get => grid[row, index]; set => grid[row, index] = value; }
         public void Move(int to) => grid.Cols.Move(index, to);
-        public object Filter { get; set; }
+        object filter;
+        public object Filter { get => filter ?? (filter = new ColumnFilter()); set => filter = value; }
         public object ActiveFilter => Filter;
         public override string ToString() => name;
     }
@@ -415,7 +417,13 @@ namespace C1.Win.C1FlexGrid
         public void Show(int level) { foreach (var r in grid.Rows) if (r.isNode) r.collapsed = r.level >= level; grid.ApplyOutline(); }
     }
 
-    public class ColumnFilter { public ConditionFilter ConditionFilter { get; } = new ConditionFilter(); }
+    public class ColumnFilter
+    {
+        public ConditionFilter ConditionFilter { get; private set; } = new ConditionFilter();
+        public void Reset() => ConditionFilter.Clear();
+        public void Apply(ConditionFilter f) => ConditionFilter = f;
+        public bool IsActive => ConditionFilter.IsActive;
+    }
     public class ConditionFilter
     {
         public Condition Condition1 { get; } = new Condition();
@@ -423,7 +431,40 @@ namespace C1.Win.C1FlexGrid
         public bool AndConditions { get; set; }
         public void Clear() { Condition1.Operator = Condition2.Operator = ConditionOperator.None; }
         public bool IsActive => Condition1.Operator != ConditionOperator.None;
+        internal bool Test(C1FlexGridBase g, object v)
+        {
+            bool a = Condition1.Test(g, v);
+            if (Condition2.Operator == ConditionOperator.None) return a;
+            return AndConditions ? a && Condition2.Test(g, v) : a || Condition2.Test(g, v);
+        }
     }
-    public class Condition { public ConditionOperator Operator { get; set; } public object Parameter { get; set; } }
+    public class Condition
+    {
+        public ConditionOperator Operator { get; set; }
+        public object Parameter { get; set; }
+        internal bool Test(C1FlexGridBase g, object v)
+        {
+            var s = Convert.ToString(v); var p = Convert.ToString(Parameter);
+            switch (Operator)
+            {
+                case ConditionOperator.Contains: return s.IndexOf(p, StringComparison.CurrentCultureIgnoreCase) >= 0;
+                case ConditionOperator.BeginsWith: return s.StartsWith(p, StringComparison.CurrentCultureIgnoreCase);
+                case ConditionOperator.EndsWith: return s.EndsWith(p, StringComparison.CurrentCultureIgnoreCase);
+            }
+            object pv = Parameter;
+            if (v != null && !(v is string) && !(v is DBNull) && Parameter is string ps) { try { pv = C1FlexGridBase.Coerce(ps, v.GetType()); } catch (Exception) { } }
+            int k = g.CompareValues(v, pv);
+            switch (Operator)
+            {
+                case ConditionOperator.Equals: return k == 0;
+                case ConditionOperator.NotEquals: return k != 0;
+                case ConditionOperator.GreaterThan: return k > 0;
+                case ConditionOperator.GreaterThanOrEqualTo: return k >= 0;
+                case ConditionOperator.LessThan: return k < 0;
+                case ConditionOperator.LessThanOrEqualTo: return k <= 0;
+            }
+            return true;
+        }
+    }
     public class PrintDocumentGridSettings { public System.Drawing.Printing.PrintDocument PrintDocument { get; } = new System.Drawing.Printing.PrintDocument(); public string Header { get; set; } public string Footer { get; set; } }
 }

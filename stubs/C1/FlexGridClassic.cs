@@ -144,6 +144,33 @@ namespace C1.Win.C1FlexGrid.Classic
         public bool get_IsSelected(int r) => R[r].Selected || (r >= Math.Min(Row, RowSel) && r <= Math.Max(Row, RowSel) && Row >= 0);
         public bool get_RowIsVisible(int r) { var b = BottomRow; return R[r].IsVisible && (r < R.Fixed || (r >= TopRow && r <= b)); }
         public int ColIndex(string key) => C.IndexOf(key);
+        public void set_IsCollapsed(int r, bool v) => IsCollapsed[r] = v;
+        public void set_IsSubtotal(int r, bool v) => IsSubtotal[r] = v;
+        public void set_IsSelected(int r, bool v) => IsSelected[r] = v;
+        public int get_RowOutlineLevel(int r) => RowOutlineLevel[r];
+        public void set_RowOutlineLevel(int r, int v) => RowOutlineLevel[r] = v;
+        public int get_ColWidth(int c) => ColWidth[c];
+        public void set_ColWidth(int c, int v) => ColWidth[c] = v;
+        public int get_RowHeight(int r) => RowHeight[r];
+        public void set_RowHeight(int r, int v) => RowHeight[r] = v;
+        public AlignmentSettings get_ColAlignment(int c) => ColAlignment[c];
+        public void set_ColAlignment(int c, AlignmentSettings v) => ColAlignment[c] = v;
+        public void set_ColKey(int c, string v) => ColKey[c] = v;
+        public void set_ColDataType(int c, Type v) => ColDataType[c] = v;
+        public string get_ColFormat(int c) => ColFormat[c];
+        public void set_ColFormat(int c, string v) => ColFormat[c] = v;
+        public object get_RowData(int r) => RowData[r];
+        public object get_ColData(int c) => ColData[c];
+        public void set_ColData(int c, object v) => ColData[c] = v;
+        public bool get_MergeCol(int c) => MergeCol[c];
+        public SortSettings get_ColSort(int c) => ColSort[c];
+        public void set_ColSort(int c, SortSettings v) => ColSort[c] = v;
+        public string get_ColEditMask(int c) => ColEditMask[c];
+        public void set_ColEditMask(int c, string v) => ColEditMask[c] = v;
+        public void SetCell(CellPropertySettings s, int r1, int c1, int r2, int c2, object v) => set_Cell(s, r1, c1, r2, c2, v);
+        public object GetCell(CellPropertySettings s, int r1, int c1, int r2 = -1, int c2 = -1) => get_Cell(s, r1, c1, r2, c2);
+        public int RowHeightMin { get => R.MinSize; set => R.MinSize = value; }
+        public int RowHeightMax { get => R.MaxSize; set => R.MaxSize = value; }
         public int get_ColIndex(string key) => C.IndexOf(key);
 
         public object get_Cell(CellPropertySettings s, int r1 = -1, int c1 = -1, int r2 = -1, int c2 = -1)
@@ -249,16 +276,6 @@ namespace C1.Win.C1FlexGrid.Classic
             }
         }
 
-        // VB6-style row/col work
-        public void AddItem(string item) => AddItem(item, R.Count);
-        public void AddItem(string item, int index)
-        {
-            var r = R.Insert(index).index;
-            var parts = (item ?? "").Split(ClipSeparators.Length > 0 ? ClipSeparators[0] : '\t');
-            for (int c = 0; c < parts.Length && c < C.Count; c++) if (parts[c] != "") set_TextMatrix(r, c, parts[c]);
-        }
-        public void RemoveItem() => RemoveItem(Row);
-        public void RemoveItem(int index) { if (index >= 0 && index < R.Count) R.Remove(index); }
         public new void Clear() => Clear(ClearWhereSettings.flexClearEverywhere, ClearWhatSettings.flexClearEverything);
         public void Clear(ClearWhereSettings where) => Clear(where, ClearWhatSettings.flexClearEverything);
         public void Clear(ClearWhereSettings where, ClearWhatSettings what)

@@ -775,6 +775,7 @@ namespace C1.Win.C1FlexGrid
             return string.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCultureIgnoreCase);
         }
         static bool IsNumber(object v) => v is byte || v is short || v is int || v is long || v is float || v is double || v is decimal || v is sbyte || v is ushort || v is uint || v is ulong;
+        public int FindRow(object value, int rowStart, int col) => FindRow(value, rowStart, col, false, true, false);
         public int FindRow(object value, int rowStart, int col, bool caseSensitive) => FindRow(value, rowStart, col, caseSensitive, true, false);
         public int FindRow(object value, int rowStart, int col, bool caseSensitive, bool fullMatch) => FindRow(value, rowStart, col, caseSensitive, fullMatch, false);
         public int FindRow(string value, int rowStart, int col, bool caseSensitive, bool fullMatch, bool wrap) => FindRow((object)value, rowStart, col, caseSensitive, fullMatch, wrap);
@@ -904,6 +905,31 @@ namespace C1.Win.C1FlexGrid
             }
             Changed();
         }
+
+        public IEnumerable<Node> Nodes => rows.Where(x => x.isNode).Select(x => x.Node).ToList();
+        public string Clip { get => Selection.Clip; set { var s = Selection; s.Clip = value; } }
+        public void AddItem(string item) => AddItem(item, rows.Count);
+        public void AddItem(string item, int index)
+        {
+            var r = rows.Insert(index).index;
+            var parts = (item ?? "").Split(ClipSeparators.Length > 0 ? ClipSeparators[0] : '\t');
+            for (int c = 0; c < parts.Length && c < cols.Count; c++) if (parts[c] != "") { if (!SetData(r, c, parts[c], true)) SetData(r, c, parts[c], false); }
+        }
+        public void RemoveItem() => RemoveItem(row);
+        public void RemoveItem(int index) { if (index >= 0 && index < rows.Count) rows.Remove(index); }
+
+        // ---- filters: a row shows when every column's condition holds
+        public void ApplyFilters()
+        {
+            for (int r = rows.Fixed; r < rows.Count; r++)
+            {
+                bool ok = true;
+                foreach (var c in cols) if (c.Filter is ColumnFilter f && f.ConditionFilter.IsActive && !f.ConditionFilter.Test(this, GetData(r, c.index))) { ok = false; break; }
+                rows[r].filterHidden = !ok;
+            }
+            Changed(); AfterFilter?.Invoke(this, EventArgs.Empty);
+        }
+        public void ClearFilter() { foreach (var c in cols) (c.Filter as ColumnFilter)?.Reset(); ApplyFilters(); }
 
         // ---- sizing
         public void AutoSizeCols() => AutoSizeCols(0, cols.Count - 1, 4);
