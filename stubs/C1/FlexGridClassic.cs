@@ -52,7 +52,7 @@ namespace C1.Win.C1FlexGrid.Classic
         }
     }
 
-    public class C1FlexGridClassic : C1FlexGridBase
+    public class C1FlexGridClassic : C1FlexGrid
     {
         RowCollection R => base.Rows;
         ColumnCollection C => base.Cols;
@@ -227,6 +227,8 @@ namespace C1.Win.C1FlexGrid.Classic
         public Color CellForeColor { get => (Color)get_Cell(CellPropertySettings.flexcpForeColor); set => set_Cell(CellPropertySettings.flexcpForeColor, Row, Col, RowSel, ColSel, value); }
         public bool CellFontBold { get => (bool)get_Cell(CellPropertySettings.flexcpFontBold); set => set_Cell(CellPropertySettings.flexcpFontBold, Row, Col, RowSel, ColSel, value); }
         public AlignmentSettings CellAlignment { get => (AlignmentSettings)get_Cell(CellPropertySettings.flexcpAlignment); set => set_Cell(CellPropertySettings.flexcpAlignment, Row, Col, RowSel, ColSel, value); }
+        public bool CellFontStrikethru { get => (bool)get_Cell(CellPropertySettings.flexcpFontStrikethru); set => set_Cell(CellPropertySettings.flexcpFontStrikethru, Row, Col, RowSel, ColSel, value); }
+        public AutoSizeSettings AutoSizeMode { get; set; }
         public CellCheckedSettings CellChecked { get => (CellCheckedSettings)get_Cell(CellPropertySettings.flexcpChecked); set => set_Cell(CellPropertySettings.flexcpChecked, Row, Col, RowSel, ColSel, value); }
         public string ComboList { get => cellComboList; set => cellComboList = value; }
         public void EditCell() => StartEditing(Row, Col);

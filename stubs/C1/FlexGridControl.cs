@@ -794,6 +794,12 @@ namespace C1.Win.C1FlexGrid
             }
             return -1;
         }
+        public int FindRowRegex(string pattern, int rowStart, int col, bool wrap)
+        {
+            var re = new Regex(pattern);
+            for (int i = 0, n = rows.Count; i < (wrap ? n : n - Math.Max(0, rowStart)); i++) { int r = (Math.Max(0, rowStart) + i) % n; if (re.IsMatch(GetDataDisplay(r, col))) return r; }
+            return -1;
+        }
         public int FindRow(object value, int rowStart, string col, bool caseSensitive, bool fullMatch, bool wrap) => FindRow(value, rowStart, ColIndexOf(col), caseSensitive, fullMatch, wrap);
         public double Aggregate(AggregateEnum f) => Aggregate(f, Selection, AggregateFlags.None);
         public double Aggregate(AggregateEnum f, CellRange rg) => Aggregate(f, rg, AggregateFlags.None);
@@ -972,6 +978,13 @@ namespace C1.Win.C1FlexGrid
                 for (int c = fx ? 0 : cols.Fixed; c < cols.Count; c++) { if (vis && !cols[c].visible) continue; line.Add(disp || r < rows.Fixed ? GetDataDisplay(r, c) : Convert.ToString(GetData(r, c), CultureInfo.CurrentCulture)); }
                 yield return line;
             }
+        }
+        public void WriteXml(string file)
+        {
+            var doc = new System.Xml.Linq.XElement("C1FlexGrid", new System.Xml.Linq.XAttribute("Rows", rows.Count), new System.Xml.Linq.XAttribute("Cols", cols.Count),
+                Enumerable.Range(0, rows.Count).Select(r => new System.Xml.Linq.XElement("Row", new System.Xml.Linq.XAttribute("Index", r),
+                    Enumerable.Range(0, cols.Count).Where(c => GetData(r, c) != null && !(GetData(r, c) is DBNull)).Select(c => new System.Xml.Linq.XElement("Cell", new System.Xml.Linq.XAttribute("Col", c), Convert.ToString(GetData(r, c), CultureInfo.InvariantCulture))))));
+            doc.Save(file);
         }
         public void LoadGrid(string file, FileFormatEnum format) => LoadGrid(file, format, FileFlags.None, Encoding.UTF8);
         public void LoadGrid(string file, FileFormatEnum format, FileFlags flags) => LoadGrid(file, format, flags, Encoding.UTF8);
