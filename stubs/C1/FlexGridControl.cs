@@ -1019,7 +1019,6 @@ namespace C1.Win.C1FlexGrid
         }
         public void SaveExcel(string file) => SaveExcel(file, null, FileFlags.None);
         public void SaveExcel(string file, FileFlags flags) => SaveExcel(file, null, flags);
-        public void SaveExcel(string file, string sheet) => SaveExcel(file, sheet, FileFlags.None);
         public void SaveExcel(string file, string sheet, FileFlags flags) => XlFile.Save(this, file, sheet, flags);
         public void LoadExcel(string file) => LoadExcel(file, null, FileFlags.None);
         public void LoadExcel(string file, FileFlags flags) => LoadExcel(file, null, flags);
@@ -1030,6 +1029,12 @@ namespace C1.Win.C1FlexGrid
         // ---- printing: the visible cells as a text page
         public PrintDocumentGridSettings PrintParameters { get; } = new PrintDocumentGridSettings();
         public bool PrintGrid(string docName) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        public bool PrintGrid(string docName, bool showDialog) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        public bool PrintGrid(string docName, bool showDialog, int orientation, int marginLR, int marginTB)
+        {
+            var ps = PrintParameters.PrintDocument.DefaultPageSettings; ps.Landscape = orientation == 2;
+            return PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        }
         public bool PrintGrid(string docName, PrintGridFlags flags) => PrintGrid(docName, flags, "", "");
         public bool PrintGrid(string docName, PrintGridFlags flags, string header, string footer)
         {

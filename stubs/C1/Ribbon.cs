@@ -193,12 +193,11 @@ namespace C1.Win.C1Ribbon
             Dock = DockStyle.Top;
             Controls.Add(body); Controls.Add(heads);
             Tabs.Changed = Rebuild;
-            Height = 88;
         }
         public ChangingCollection<RibbonTab> Tabs { get; } = new ChangingCollection<RibbonTab>();
         public RibbonTab SelectedTab { get => selected; set { selected = value; Rebuild(); } }
         public int SelectedTabIndex { get => Tabs.IndexOf(selected); set => SelectedTab = Tabs[value]; }
-        public bool Minimized { get => minimized; set { minimized = value; body.Visible = !value; Height = value ? heads.Height : heads.Height + body.Height; } }
+        public bool Minimized { get => minimized; set { minimized = value; body.Visible = !value; Height = 0; } }
         public RibbonApplicationMenu ApplicationMenuHolder { get => appMenu; set { appMenu = value; if (value != null) value.Ribbon = this; Rebuild(); } }
         public RibbonConfigToolBar ConfigToolBarHolder { get; set; }
         public RibbonQat QatHolder { get; set; }
@@ -207,6 +206,8 @@ namespace C1.Win.C1Ribbon
         public VisualStyle VisualStyle { get; set; }
         public void BeginInit() => init = true;
         public void EndInit() { init = false; Rebuild(); }
+        protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
+            => base.SetBoundsCore(x, y, width, heads.Height + (minimized ? 0 : body.Height), specified);
 
         internal void Rebuild()
         {
