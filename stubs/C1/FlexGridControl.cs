@@ -556,10 +556,10 @@ namespace C1.Win.C1FlexGrid
             switch (k & Keys.KeyCode) { case Keys.Up: case Keys.Down: case Keys.Left: case Keys.Right: case Keys.Home: case Keys.End: case Keys.PageUp: case Keys.PageDown: return true; case Keys.Enter: return KeyActionEnter != KeyActionEnum.None; case Keys.Tab: return KeyActionTab != KeyActionEnum.None; }
             return base.IsInputKey(k);
         }
-        protected override void OnKeyDown(KeyEventArgs e)
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) Navigate(e); }
+        void Navigate(KeyEventArgs e)
         {
-            base.OnKeyDown(e);
-            if (e.Handled || row < 0) return;
+            if (row < 0) return;
             int r = row, c = col; bool ext = e.Shift && SelectionMode != SelectionModeEnum.Cell;
             int rs = ext ? rowSel : row, cs = ext ? colSel : col;
             switch (e.KeyCode)
@@ -681,9 +681,9 @@ namespace C1.Win.C1FlexGrid
             switch (e.KeyCode)
             {
                 case Keys.Escape: FinishEditing(true); Focus(); e.Handled = true; break;
-                case Keys.Enter: if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(Keys.Enter)); } e.Handled = true; e.SuppressKeyPress = true; break;
-                case Keys.Tab: if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(e.KeyData)); } e.Handled = true; break;
-                case Keys.Up: case Keys.Down: if (!combo && !(sender is ComboBox)) { if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(e.KeyData)); } e.Handled = true; } break;
+                case Keys.Enter: if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(Keys.Enter)); } e.Handled = true; e.SuppressKeyPress = true; break;
+                case Keys.Tab: if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(e.KeyData)); } e.Handled = true; break;
+                case Keys.Up: case Keys.Down: if (!combo && !(sender is ComboBox)) { if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(e.KeyData)); } e.Handled = true; } break;
             }
         }
         void Editor_KeyPress(object sender, KeyPressEventArgs e)
