@@ -186,13 +186,14 @@ namespace C1.Win.C1Ribbon
     public class C1Ribbon : Control, ISupportInitialize
     {
         readonly ToolStrip heads = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden };
-        readonly ToolStrip body = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden, ImageScalingSize = new Size(32, 32), AutoSize = false, Height = 60 };
+        readonly ToolStrip body = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden, ImageScalingSize = new Size(32, 32), LayoutStyle = ToolStripLayoutStyle.Flow, MinimumSize = new Size(0, 60) };
         RibbonTab selected; bool init, minimized; RibbonApplicationMenu appMenu;
         public C1Ribbon()
         {
             Dock = DockStyle.Top;
             Controls.Add(body); Controls.Add(heads);
             Tabs.Changed = Rebuild;
+            body.SizeChanged += (s, e) => Height = 0;
         }
         public ChangingCollection<RibbonTab> Tabs { get; } = new ChangingCollection<RibbonTab>();
         public RibbonTab SelectedTab { get => selected; set { selected = value; Rebuild(); } }
