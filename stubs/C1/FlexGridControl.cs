@@ -556,10 +556,10 @@ namespace C1.Win.C1FlexGrid
             switch (k & Keys.KeyCode) { case Keys.Up: case Keys.Down: case Keys.Left: case Keys.Right: case Keys.Home: case Keys.End: case Keys.PageUp: case Keys.PageDown: return true; case Keys.Enter: return KeyActionEnter != KeyActionEnum.None; case Keys.Tab: return KeyActionTab != KeyActionEnum.None; }
             return base.IsInputKey(k);
         }
-        protected override void OnKeyDown(KeyEventArgs e)
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) Navigate(e); }
+        void Navigate(KeyEventArgs e)
         {
-            base.OnKeyDown(e);
-            if (e.Handled || row < 0) return;
+            if (row < 0) return;
             int r = row, c = col; bool ext = e.Shift && SelectionMode != SelectionModeEnum.Cell;
             int rs = ext ? rowSel : row, cs = ext ? colSel : col;
             switch (e.KeyCode)
@@ -681,9 +681,9 @@ namespace C1.Win.C1FlexGrid
             switch (e.KeyCode)
             {
                 case Keys.Escape: FinishEditing(true); Focus(); e.Handled = true; break;
-                case Keys.Enter: if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(Keys.Enter)); } e.Handled = true; e.SuppressKeyPress = true; break;
-                case Keys.Tab: if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(e.KeyData)); } e.Handled = true; break;
-                case Keys.Up: case Keys.Down: if (!combo && !(sender is ComboBox)) { if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(e.KeyData)); } e.Handled = true; } break;
+                case Keys.Enter: if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(Keys.Enter)); } e.Handled = true; e.SuppressKeyPress = true; break;
+                case Keys.Tab: if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(e.KeyData)); } e.Handled = true; break;
+                case Keys.Up: case Keys.Down: if (!combo && !(sender is ComboBox)) { if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(e.KeyData)); } e.Handled = true; } break;
             }
         }
         void Editor_KeyPress(object sender, KeyPressEventArgs e)
@@ -775,6 +775,7 @@ namespace C1.Win.C1FlexGrid
             return string.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCultureIgnoreCase);
         }
         static bool IsNumber(object v) => v is byte || v is short || v is int || v is long || v is float || v is double || v is decimal || v is sbyte || v is ushort || v is uint || v is ulong;
+        public int FindRow(object value, int rowStart, int col) => FindRow(value, rowStart, col, false, true, false);
         public int FindRow(object value, int rowStart, int col, bool caseSensitive) => FindRow(value, rowStart, col, caseSensitive, true, false);
         public int FindRow(object value, int rowStart, int col, bool caseSensitive, bool fullMatch) => FindRow(value, rowStart, col, caseSensitive, fullMatch, false);
         public int FindRow(string value, int rowStart, int col, bool caseSensitive, bool fullMatch, bool wrap) => FindRow((object)value, rowStart, col, caseSensitive, fullMatch, wrap);
@@ -791,6 +792,12 @@ namespace C1.Win.C1FlexGrid
                 if (fullMatch ? string.Equals(d, s, cmp) : d.StartsWith(s, cmp)) return r;
                 if (!fullMatch && GetDataDisplay(r, col).StartsWith(s, cmp)) return r;
             }
+            return -1;
+        }
+        public int FindRowRegex(string pattern, int rowStart, int col, bool wrap)
+        {
+            var re = new Regex(pattern);
+            for (int i = 0, n = rows.Count; i < (wrap ? n : n - Math.Max(0, rowStart)); i++) { int r = (Math.Max(0, rowStart) + i) % n; if (re.IsMatch(GetDataDisplay(r, col))) return r; }
             return -1;
         }
         public int FindRow(object value, int rowStart, string col, bool caseSensitive, bool fullMatch, bool wrap) => FindRow(value, rowStart, ColIndexOf(col), caseSensitive, fullMatch, wrap);
@@ -905,6 +912,31 @@ namespace C1.Win.C1FlexGrid
             Changed();
         }
 
+        public IEnumerable<Node> Nodes => rows.Where(x => x.isNode).Select(x => x.Node).ToList();
+        public string Clip { get => Selection.Clip; set { var s = Selection; s.Clip = value; } }
+        public void AddItem(string item) => AddItem(item, rows.Count);
+        public void AddItem(string item, int index)
+        {
+            var r = rows.Insert(index).index;
+            var parts = (item ?? "").Split(ClipSeparators.Length > 0 ? ClipSeparators[0] : '\t');
+            for (int c = 0; c < parts.Length && c < cols.Count; c++) if (parts[c] != "") { if (!SetData(r, c, parts[c], true)) SetData(r, c, parts[c], false); }
+        }
+        public void RemoveItem() => RemoveItem(row);
+        public void RemoveItem(int index) { if (index >= 0 && index < rows.Count) rows.Remove(index); }
+
+        // ---- filters: a row shows when every column's condition holds
+        public void ApplyFilters()
+        {
+            for (int r = rows.Fixed; r < rows.Count; r++)
+            {
+                bool ok = true;
+                foreach (var c in cols) if (c.Filter is ColumnFilter f && f.ConditionFilter.IsActive && !f.ConditionFilter.Test(this, GetData(r, c.index))) { ok = false; break; }
+                rows[r].filterHidden = !ok;
+            }
+            Changed(); AfterFilter?.Invoke(this, EventArgs.Empty);
+        }
+        public void ClearFilter() { foreach (var c in cols) (c.Filter as ColumnFilter)?.Reset(); ApplyFilters(); }
+
         // ---- sizing
         public void AutoSizeCols() => AutoSizeCols(0, cols.Count - 1, 4);
         public void AutoSizeCols(int c1, int c2, int extra) => AutoSizeCols(0, c1, rows.Count - 1, c2, extra, 0);
@@ -947,6 +979,13 @@ namespace C1.Win.C1FlexGrid
                 yield return line;
             }
         }
+        public void WriteXml(string file)
+        {
+            var doc = new System.Xml.Linq.XElement("C1FlexGrid", new System.Xml.Linq.XAttribute("Rows", rows.Count), new System.Xml.Linq.XAttribute("Cols", cols.Count),
+                Enumerable.Range(0, rows.Count).Select(r => new System.Xml.Linq.XElement("Row", new System.Xml.Linq.XAttribute("Index", r),
+                    Enumerable.Range(0, cols.Count).Where(c => GetData(r, c) != null && !(GetData(r, c) is DBNull)).Select(c => new System.Xml.Linq.XElement("Cell", new System.Xml.Linq.XAttribute("Col", c), Convert.ToString(GetData(r, c), CultureInfo.InvariantCulture))))));
+            doc.Save(file);
+        }
         public void LoadGrid(string file, FileFormatEnum format) => LoadGrid(file, format, FileFlags.None, Encoding.UTF8);
         public void LoadGrid(string file, FileFormatEnum format, FileFlags flags) => LoadGrid(file, format, flags, Encoding.UTF8);
         public void LoadGrid(string file, FileFormatEnum format, FileFlags flags, Encoding enc)
@@ -980,7 +1019,6 @@ namespace C1.Win.C1FlexGrid
         }
         public void SaveExcel(string file) => SaveExcel(file, null, FileFlags.None);
         public void SaveExcel(string file, FileFlags flags) => SaveExcel(file, null, flags);
-        public void SaveExcel(string file, string sheet) => SaveExcel(file, sheet, FileFlags.None);
         public void SaveExcel(string file, string sheet, FileFlags flags) => XlFile.Save(this, file, sheet, flags);
         public void LoadExcel(string file) => LoadExcel(file, null, FileFlags.None);
         public void LoadExcel(string file, FileFlags flags) => LoadExcel(file, null, flags);
@@ -991,6 +1029,12 @@ namespace C1.Win.C1FlexGrid
         // ---- printing: the visible cells as a text page
         public PrintDocumentGridSettings PrintParameters { get; } = new PrintDocumentGridSettings();
         public bool PrintGrid(string docName) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        public bool PrintGrid(string docName, bool showDialog) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        public bool PrintGrid(string docName, bool showDialog, int orientation, int marginLR, int marginTB)
+        {
+            var ps = PrintParameters.PrintDocument.DefaultPageSettings; ps.Landscape = orientation == 2;
+            return PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        }
         public bool PrintGrid(string docName, PrintGridFlags flags) => PrintGrid(docName, flags, "", "");
         public bool PrintGrid(string docName, PrintGridFlags flags, string header, string footer)
         {
