@@ -15,10 +15,12 @@ Public Module SQLLib
     End Sub
 
     Private Function NewCommand(ByVal Sql As String, ByVal Second As Boolean, ByVal Trans As IDbTransaction, ByVal TimeOut As Integer) As IDbCommand
-        OpenCn(Second)
+        ' A live transaction brings its own connection (the caller's, or MyCn/MyCn2).
+        If Trans IsNot Nothing AndAlso (Trans.Connection Is Nothing OrElse (TypeOf Trans.Connection Is OdbcConnection) <> Second) Then Trans = Nothing
+        If Trans Is Nothing Then OpenCn(Second)
         Dim Cmd As IDbCommand
         If Second Then Cmd = New OdbcCommand(Sql, MyCn2) Else Cmd = New SqlCommand(Sql, MyCn)
-        If Trans IsNot Nothing AndAlso Trans.Connection Is Cmd.Connection Then Cmd.Transaction = Trans
+        If Trans IsNot Nothing Then Cmd.Connection = Trans.Connection : Cmd.Transaction = Trans
         Cmd.CommandTimeout = If(TimeOut > 0, TimeOut, 0)
         Return Cmd
     End Function
@@ -37,10 +39,11 @@ Public Module SQLLib
                             Optional ByRef [ReadOnly] As Boolean = True, Optional ByRef ErrLevel As Short = 0, Optional ByRef TimeOut As Integer = 200,
                             Optional ByRef UseSecondCnn As Boolean = False, Optional ByVal islocal As Boolean = False, Optional ByVal ExeTimeout As Integer = 3600,
                             Optional ByVal useCache As Boolean = False, Optional ByVal Async As Boolean = False, Optional ByVal strSQLstr As String = "",
-                            Optional ByVal sqlCt As IDbTransaction = Nothing, Optional ByVal ConnTimeOut As Integer = 0) As DataTable
+                            Optional ByVal sqlCt As IDbTransaction = Nothing, Optional ByVal ConnTimeOut As Integer = 0, Optional ByVal rxCache As Boolean = False) As DataTable
         Dim Sql As String = If(SqlStr <> "", SqlStr, strSQLstr)
         Dim Trans As IDbTransaction = If(Owntrans, sqlCt)
         If Trim(strOrderby) <> "" Then Sql &= " ORDER BY " & strOrderby
+        useCache = useCache Or rxCache
         SqlError = 0 : SqlErrorDesc = ""
         If useCache AndAlso JMCacheDSPSource.Tables.Contains(Sql) Then Return JMCacheDSPSource.Tables(Sql).Copy
         Dim Dt As New DataTable
@@ -58,6 +61,23 @@ Public Module SQLLib
             End If
         Catch Ex As Exception
             SetError(Ex, Sql, ErrLevel, ErrLevel = 0)
+        End Try
+        Return Dt
+    End Function
+
+    ' The library's own queries: values as parameters @p0, @p1... on MyCn; errors go to the stack (level 1).
+    Friend Function SelectPrm(ByVal Sql As String, ByVal ParamArray Values() As Object) As DataTable
+        Dim Dt As New DataTable
+        SqlError = 0 : SqlErrorDesc = ""
+        Try
+            Dim Cmd As SqlCommand = NewCommand(Sql, False, Nothing, 200)
+            For I As Integer = 0 To Values.Length - 1
+                Cmd.Parameters.AddWithValue("@p" & I, If(Values(I), DBNull.Value))
+            Next
+            Call New SqlDataAdapter(Cmd).Fill(Dt)
+            Cmd.Dispose()
+        Catch Ex As Exception
+            SetError(Ex, Sql, 0, False)
         End Try
         Return Dt
     End Function
