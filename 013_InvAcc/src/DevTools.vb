@@ -949,7 +949,7 @@ Err_:
 #End Region
 
 
-    Public Function FlxCreateDataTable(flex As C1.Win.C1FlexGrid.C1FlexGrid) As DataTable
+    Public Function FlxCreateDataTable(flex As C1.Win.C1FlexGrid.C1FlexGridBase) As DataTable
 
         Dim dt = New DataTable()
         For i = flex.Cols.Fixed To flex.Cols.Count - 1
@@ -1499,6 +1499,33 @@ Err_:
                 S = "  " & "خطای نامشخص در هنگام برقراری اتصال با مدیر سیستم تماس بگیرید "
         End Select
         Return S
+    End Function
+
+    ''' <summary>Runs Sql with Values bound as @p0, @p1, ...; a failure is shown and gives an empty table (ParamSelect) or -1 (ParamExec).</summary>
+    Friend Function ParamSelect(ByVal Sql As String, ByVal Trans As IDbTransaction, ParamArray Values() As Object) As DataTable
+        ParamSelect = New DataTable
+        Try
+            Dim Da As New SqlDataAdapter(ParamCommand(Sql, Trans, Values))
+            Da.Fill(ParamSelect)
+        Catch ex As Exception
+            SQLLib.PushErr(ex.Message, 1) : QueryErrors()
+        End Try
+    End Function
+
+    Friend Function ParamExec(ByVal Sql As String, ParamArray Values() As Object) As Integer
+        Try
+            Return ParamCommand(Sql, Nothing, Values).ExecuteNonQuery()
+        Catch ex As Exception
+            SQLLib.PushErr(ex.Message, 1) : QueryErrors()
+            Return -1
+        End Try
+    End Function
+
+    Private Function ParamCommand(ByVal Sql As String, ByVal Trans As IDbTransaction, ByVal Values() As Object) As SqlCommand
+        ParamCommand = New SqlCommand(Sql, Pub1.MyCn, CType(Trans, SqlTransaction))
+        For i As Integer = 0 To Values.Length - 1
+            ParamCommand.Parameters.AddWithValue("@p" & i, If(Values(i), DBNull.Value))
+        Next
     End Function
 
     Public Function InvokeStringMethod(typeName As String, methodName As String, stringParam As Object()) As String

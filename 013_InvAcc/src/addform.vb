@@ -29,16 +29,13 @@ Friend Class addform
         ' Reports already in the group are not offered again.
         cmbReport.DisplayMember = "RepDesc"
         cmbReport.ValueMember = "reportId"
-        cmbReport.DataSource = SQLLib.SelectX("SELECT reportId, reportName, CAST(reportId AS varchar(20)) + ' - ' + reportName AS RepDesc FROM Z_Report WHERE reportId NOT IN (SELECT reportId FROM Z_ReportInGroup WHERE groupId = " & GroupId & ") ORDER BY reportId")
+        cmbReport.DataSource = DevTools.ParamSelect("SELECT reportId, reportName, CAST(reportId AS varchar(20)) + ' - ' + reportName AS RepDesc FROM Z_Report WHERE reportId NOT IN (SELECT reportId FROM Z_ReportInGroup WHERE groupId = @p0) ORDER BY reportId", Nothing, GroupId)
     End Sub
 
     Private Sub okbutton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles okbutton.Click
         If cmbReport.SelectedIndex = -1 Then Exit Sub
         Dim RepId As Integer = cmbReport.SelectedValue
-        If SQLLib.ExecuteX("INSERT INTO Z_ReportInGroup (groupID, ReportID) VALUES (" & GroupId & " , " & RepId & ")", False) < 0 Then
-            DevTools.QueryErrors()
-            Exit Sub
-        End If
+        If DevTools.ParamExec("INSERT INTO Z_ReportInGroup (groupID, ReportID) VALUES (@p0, @p1)", GroupId, RepId) < 0 Then Exit Sub
         Dim af As frmReports = System.Windows.Forms.Application.OpenForms.Item("frmReports")
         If af IsNot Nothing Then
             Dim nodes() As System.Windows.Forms.TreeNode = af.reportTree.Nodes.Find("N" & GroupId, True)

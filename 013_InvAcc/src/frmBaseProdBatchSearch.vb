@@ -143,7 +143,7 @@ Friend Class frmBaseProdBatchSearch
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         Select Case KeyCode
-            Case vbKeyF2 'SearchByF2
+            Case Keys.F2 'SearchByF2
                 Dsc_Srch.DscSrch(JMPUB.Pub1.enmSearchCode.SrchGoods, TxtProdeCode, lblprodcode, JMPUB.Pub1.CallTypeEnum.Normal, "", JMPUB.Pub1.enmSystemCode.None, 0, 0, DevTools.DataLoadType.Common)
             Case 13 'vbkeyenter
                 Tools.MoveHandle(KeyCode)

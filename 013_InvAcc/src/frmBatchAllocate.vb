@@ -42,7 +42,7 @@ Friend Class frmBatchAllocate
         szWhere = szWhere & " and GB.BatchNo between " & Val(fromBatch.Text) & " and " & Val(toBatch.Text) & IIf(Trim(txtBatchDsc.Text) <> "", " AND GB.BatchDsc like '%" & Replace(Trim(txtBatchDsc.Text), "'", "''") & "%'", "")
         ' Priority index 0 sorts by computed stock, largest first; 1 by expiry date; 2 by batch
         ' year then batch number.
-        szSort = Switch(cmbPriority.SelectedIndex = 0, " SUM( (-2 * ISNULL(GV.RDType,0) + 3 ) *  ISNULL(GV.Amount,0)) Desc", cmbPriority.SelectedIndex = 1, " GB.expireDate", cmbPriority.SelectedIndex = 2, " GV.BatchYear,GV.BatchNo")
+        szSort = Interaction.Switch(cmbPriority.SelectedIndex = 0, " SUM( (-2 * ISNULL(GV.RDType,0) + 3 ) *  ISNULL(GV.Amount,0)) Desc", cmbPriority.SelectedIndex = 1, " GB.expireDate", cmbPriority.SelectedIndex = 2, " GV.BatchYear,GV.BatchNo")
         ' Stock weights each movement by (-2 * RDType + 3): RDType 1 adds the amount and RDType 2
         ' subtracts it, so 10 in and 4 out gives 6. The outer join keeps batches with no
         ' movements, at stock 0.

@@ -242,7 +242,7 @@ ERRORHANDLER:
     Public Function ExecuteX(ByRef cmd As String, Optional ByRef MsgFlag As Boolean = False, Optional ByRef pTimeOut As Integer = 200, Optional ByRef UseSecondCnn As Boolean = False, Optional ByRef cmdMsgFlag As Boolean = True, Optional ByRef ErrLevel As Short = 0, Optional ByRef OwnTrans As IDbTransaction = Nothing) As Integer
         ' These are reset first so that SqlError and Err left by an earlier call cannot be
         ' mistaken for this call's outcome.
-        SqlError = 0
+        SQLLib.SqlError = 0
         SqlErrorDesc = ""
         Err.Clear()
         On Error GoTo ErrorHandler
@@ -289,11 +289,11 @@ ERRORHANDLER:
             sqlCmd.Dispose()
             sqlAdapter.Dispose()
         End If
-        SqlError = 0
+        SQLLib.SqlError = 0
         Exit Function
 
 ErrorHandler:
-        SqlError = -1
+        SQLLib.SqlError = -1
         SqlErrorDesc = Err.Description
         ' A failure returns -2, or the negated Number for a SqlException, so callers test for a
         ' result below zero. Success returns the affected row count.

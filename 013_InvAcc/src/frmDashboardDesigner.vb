@@ -28,7 +28,7 @@ Friend Class frmDashboardDesigner
 
     Private Sub frmDashboardDesigner_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dt As DataTable = DevTools.DashboardDataSource
-        Dim old As DataTable = SQLLib.SelectX("Select * From Z_Dashboards where ReportId=" & Val(DevTools.DashBoardDataSourceName))
+        Dim old As DataTable = DevTools.ParamSelect("Select * From Z_Dashboards where ReportId = @p0", Nothing, CInt(Val(DevTools.DashBoardDataSourceName)))
         Dim oldXml As String = ""
         If old.Rows.Count > 0 Then
             txtName.Text = Tools.NullCheck(old.Rows(0)("DashboardName"), "")
@@ -64,12 +64,7 @@ Friend Class frmDashboardDesigner
             If lstFields.GetItemChecked(i) Then xml.Append("<Column DataMember=""" & esc(DevTools.DashboardDataSource.Columns(i).ColumnName) & """ Caption=""" & esc(lstFields.Items(i)) & """ />")
         Next
         xml.Append("</Grid></Items></Dashboard>")
-        Dim sql As String = "dbo.Z_DashboardSave " & Val(DevTools.DashBoardDataSourceName) & ",'" & Replace(xml.ToString, "'", "''") & "','" & Replace(Trim(txtName.Text), "'", "''") & "'," & Pub1.objConnect.SystemCode & "," & Val(txtOrder.Text) & ",'" & Replace(DevTools.DashBoardQuery, "'", "''") & "',0"
-        If SQLLib.ExecuteX(sql, False) < 0 Then
-            DevTools.QueryErrors()
-        Else
-            MsgBox("وضعیت ذخیره شد")
-        End If
+        If DevTools.ParamExec("EXEC dbo.Z_DashboardSave @p0, @p1, @p2, @p3, @p4, @p5, 0", CInt(Val(DevTools.DashBoardDataSourceName)), xml.ToString, Trim(txtName.Text), Pub1.objConnect.SystemCode, CInt(Val(txtOrder.Text)), DevTools.DashBoardQuery) >= 0 Then MsgBox("وضعیت ذخیره شد")
     End Sub
 
     Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click

@@ -335,4 +335,8 @@ Partial Class frmDataView
 
     End Sub
 #End Region
+    ''' <summary>Type names the grid columns take as DataType.</summary>
+    Private NotInheritable Class EEtype
+        Public Const [Boolean] As String = "System.Boolean", CY As String = "System.Decimal", TX As String = "System.String", dat As String = "System.DateTime"
+    End Class
 End Class

@@ -73,9 +73,7 @@ Friend Class frmDeleteFixDoc
                             ' limits the delete to the listed voucher.
                             strADO = "Delete From C_InvFixDocs Where BucketNo =" & Trim(.get_TextMatrix(I, clBucketNo)) & " And BalanceId =" & Trim(.get_TextMatrix(I, clBalanceId))
 
-                            With SQLLib
-                                If .ExecuteX(strADO, False, 200, False, True, Err.Number, MyTs) = -1 Then GoTo Err1
-                            End With
+                            If SQLLib.ExecuteX(strADO, False, 200, False, True, Err.Number, MyTs) = -1 Then GoTo Err1
                         End If
                     Next I
                 End With
@@ -103,11 +101,9 @@ Err_Renamed:
         MyTs.Rollback()
         ErrObj = Err
 
-        With SQLLib
-            If Not .CheckAdoErr(ErrObj, Err_Renamed, False) Then
-                If Not .CheckVBErr(Err_Renamed) Then Call .PushErr("CmdSave: Unknown Error! ", Err_Renamed)
-            End If
-        End With
+        If Not SQLLib.CheckAdoErr(ErrObj, Err_Renamed, False) Then
+            If Not SQLLib.CheckVBErr(Err_Renamed) Then Call SQLLib.PushErr("CmdSave: Unknown Error! ", Err_Renamed)
+        End If
 Err1:
         Call SQLLib.PushErr("CmdSave: Can't Complete The Operations!", Err_Renamed)
         QueryErrors(False)
@@ -152,11 +148,9 @@ Err_Renamed:
         Dim ErrObj As ErrObject
         ErrObj = Err
 
-        With SQLLib
-            If Not .CheckAdoErr(ErrObj, Err_Renamed, False) Then
-                If Not .CheckVBErr(Err_Renamed) Then Call .PushErr("CmdSave: Unknown Error! ", Err_Renamed)
-            End If
-        End With
+        If Not SQLLib.CheckAdoErr(ErrObj, Err_Renamed, False) Then
+            If Not SQLLib.CheckVBErr(Err_Renamed) Then Call SQLLib.PushErr("CmdSave: Unknown Error! ", Err_Renamed)
+        End If
 Err1:
         Call SQLLib.PushErr("CmdSave: Can't Complete The Operations!", Err_Renamed)
         QueryErrors(False)

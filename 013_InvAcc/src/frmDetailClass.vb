@@ -9,6 +9,7 @@ Friend Class frmDetailClass
         ''' UPDATE.
         ''' </summary>
         Private det_state As Short
+        Private Const MODInsert As Short = 2, MODEdit As Short = 3
         Public Sub ClassCode_Valid()
             Dim tmp As DataTable
 

@@ -200,7 +200,7 @@ Err_Handler:
             End If
         End If
 L1:
-        bError = QueryErrors()
+        QueryErrors()
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
     End Sub

@@ -45,8 +45,7 @@ Friend Class frmFact
     End Sub
 
     Public Sub outcallInvoke(ByVal pFinancYear As Object, ByVal pFactNo As Integer, ByVal pTypeNo As Short, ByVal pCallType As Pub1.CallTypeEnum, ByVal pFactClass As Short, ByVal OwnerForm As System.Windows.Forms.Form, Optional ByVal IdRow As Decimal = 0)
-        Dim cond As String = "TypeNo = " & pTypeNo & " And FinancYear = '" & Replace(Trim(CStr(pFinancYear)), "'", "''") & "' And FactNo = " & pFactNo
-        Dim h As DataTable = SQLLib.UseX("Fact", cond)
+        Dim h As DataTable = DevTools.ParamSelect("SELECT * FROM Fact WHERE TypeNo = @p0 AND FinancYear = @p1 AND FactNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pFactNo)
         If h.Rows.Count = 0 Then
             Message.Msg("صورتحساب يافت نشد", MsgBoxStyle.OkOnly)
             Exit Sub
@@ -61,7 +60,7 @@ Friend Class frmFact
             If h.Columns.Contains("TempDocNo") Then TempDocNo.Text = Tools.NullCheck(.Item("TempDocNo"), 0)
             If h.Columns.Contains("Description") Then txtDesc.Text = Tools.NullCheck(.Item("Description"), "")
         End With
-        Tools.ReportFGOLE("FactItem1", fgList, cond)
+        Tools.ReportFGTable(DevTools.ParamSelect("SELECT * FROM FactItem1 WHERE TypeNo = @p0 AND FinancYear = @p1 AND FactNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pFactNo), fgList, False, True, False, -1, 1)
         Me.Text = "صورتحساب " & dcmTypeNo.Text & " - " & pFactNo
         If OwnerForm Is Nothing Then Me.Show() Else Me.Show(OwnerForm)
     End Sub

@@ -47,15 +47,14 @@ Friend Class frmGRDB
     End Sub
 
     Public Sub outcallInvoke(ByVal pFinancYear As Object, ByVal pRDBaseNo As Integer, ByVal pTypeNo As Short, ByVal OwnerForm As System.Windows.Forms.Form, Optional ByVal IdRow As Decimal = 0)
-        Dim cond As String = "TypeNo = " & pTypeNo & " And FinancYear = '" & Replace(Trim(CStr(pFinancYear)), "'", "''") & "' And RDBaseNo = " & pRDBaseNo
-        Dim h As DataTable = SQLLib.UseX("GRDBHeader", cond)
+        Dim h As DataTable = DevTools.ParamSelect("SELECT * FROM GRDBHeader WHERE TypeNo = @p0 AND FinancYear = @p1 AND RDBaseNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pRDBaseNo)
         If h.Rows.Count = 0 Then
             Message.Msg("مبنا يافت نشد", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
         dcmTypeNo.DataSource = SQLLib.SelectX("Select * From BaseType Order by TypeDsc")
         dcmTypeNo.SelectedValue = pTypeNo
-        adcBaseTypeSource.DataSource = SQLLib.UseX("BaseType", "TypeNo = " & pTypeNo)
+        adcBaseTypeSource.DataSource = DevTools.ParamSelect("SELECT * FROM BaseType WHERE TypeNo = @p0", Nothing, pTypeNo)
         FinancYear.Text = Trim(CStr(pFinancYear))
         RDBaseNo.Text = pRDBaseNo
         With h.Rows(0)
@@ -64,7 +63,7 @@ Friend Class frmGRDB
             DetailCode2.Text = Tools.NullCheck(.Item("DetailCode2"), "")
             txtDesc.Text = Tools.NullCheck(.Item("Description"), "")
         End With
-        Tools.ReportFGOLE("G_GRD_vwBase", fgList, cond)
+        Tools.ReportFGTable(DevTools.ParamSelect("SELECT * FROM G_GRD_vwBase WHERE TypeNo = @p0 AND FinancYear = @p1 AND RDBaseNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pRDBaseNo), fgList, False, True, False, -1, 1)
         Me.Text = "مبنا " & dcmTypeNo.Text & " - " & pRDBaseNo
         If OwnerForm Is Nothing Then Me.Show() Else Me.Show(OwnerForm)
     End Sub

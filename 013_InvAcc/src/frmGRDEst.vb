@@ -325,13 +325,13 @@ Friend Class frmGRDEst
                 Case clFee
                     ' Fee times amount is rounded to a whole price, for example fee 12.5 and
                     ' amount 4 give 50.
-                    .set_TextMatrix(eventArgs.Row, clPrice, Math.Round(Str(.ValueMatrix(eventArgs.Row, clFee) * .ValueMatrix(eventArgs.Row, clAmount)), 0))
+                    .set_TextMatrix(eventArgs.Row, clPrice, Math.Round(Val(Str(.ValueMatrix(eventArgs.Row, clFee) * .ValueMatrix(eventArgs.Row, clAmount))), 0))
                 Case clMatPrice, clWagePrice, clOverPrice
                     ' The three cost columns replace the price with their whole-number sum, for
                     ' example 100 + 40 + 10 = 150. With amount 7 the fee becomes 150 / 7 = 21.429,
                     ' kept to three decimals. The fee is left unchanged when the amount is zero.
-                    .set_TextMatrix(eventArgs.Row, clPrice, Math.Round(Str(.ValueMatrix(eventArgs.Row, clMatPrice) + .ValueMatrix(eventArgs.Row, clWagePrice) + .ValueMatrix(eventArgs.Row, clOverPrice)), 0))
-                    If Not .ValueMatrix(eventArgs.Row, clAmount) = 0 Then .set_TextMatrix(eventArgs.Row, clFee, Math.Round(Str((.ValueMatrix(eventArgs.Row, clMatPrice) + .ValueMatrix(eventArgs.Row, clWagePrice) + .ValueMatrix(eventArgs.Row, clOverPrice)) / .ValueMatrix(eventArgs.Row, clAmount)), 3))
+                    .set_TextMatrix(eventArgs.Row, clPrice, Math.Round(Val(Str(.ValueMatrix(eventArgs.Row, clMatPrice) + .ValueMatrix(eventArgs.Row, clWagePrice) + .ValueMatrix(eventArgs.Row, clOverPrice))), 0))
+                    If Not .ValueMatrix(eventArgs.Row, clAmount) = 0 Then .set_TextMatrix(eventArgs.Row, clFee, Math.Round(Val(Str((.ValueMatrix(eventArgs.Row, clMatPrice) + .ValueMatrix(eventArgs.Row, clWagePrice) + .ValueMatrix(eventArgs.Row, clOverPrice)) / .ValueMatrix(eventArgs.Row, clAmount))), 3))
             End Select
         End With
 

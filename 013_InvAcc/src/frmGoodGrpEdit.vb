@@ -15,6 +15,7 @@ Friend Class frmGoodGrpEdit
     Public cNode_ As TreeNode
     Public pNode_ As TreeNode
     Public State_ As Short
+    Private Const ST_New As Short = 2, ST_Edit As Short = 3
     Dim first As Boolean
     Dim _pCatType As Short
 

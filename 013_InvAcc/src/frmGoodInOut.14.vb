@@ -144,9 +144,9 @@ ErrHandler:
         Err.Clear()
         outed = False
 
-        start = Timer
+        start = DateAndTime.Timer
 
-        Do While Not outed And Timer - start < 5
+        Do While Not outed And DateAndTime.Timer - start < 5
             'رد پذيرش بصورت عادي و درياف
 
             Com = "RDType , FinancYear , RDNo , TypeNo , RDDate , StrDate , Description , SerialNo , " &

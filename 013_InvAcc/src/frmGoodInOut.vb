@@ -195,7 +195,7 @@ Partial Public Class frmGoodInOut
     ''' <summary>Enter loads the voucher RDType + FinancYear + RDNo + InvCode: header boxes, then the rows.</summary>
     Private Sub mseRDNo_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles mseRDNo.KeyDown
         If eventArgs.KeyCode <> Keys.Enter Or Trim(mseRDNo.Text) = "" Or dcmInvCode.SelectedIndex = -1 Then Exit Sub
-        Dim rs As DataTable = JMPUB.SQLLib.UseX("GoodRecDlvH", "RDType = " & varRdType & " And FinancYear = '" & Replace(Trim(mseFinancYear.Text), "'", "''") & "' And RDNo = " & SqlNumber(mseRDNo.Text) & " And InvCode = " & dcmInvCode.SelectedValue)
+        Dim rs As DataTable = DevTools.ParamSelect("SELECT * FROM GoodRecDlvH WHERE RDType = @p0 AND FinancYear = @p1 AND RDNo = @p2 AND InvCode = @p3", Nothing, varRdType, Trim(mseFinancYear.Text), CInt(Val(mseRDNo.Text)), CInt(dcmInvCode.SelectedValue))
         If rs.Rows.Count = 0 Then
             JMPUB.Message.Msg("سندي با اين شماره موجود نيست", MsgBoxStyle.OkOnly)
             Exit Sub
@@ -221,9 +221,8 @@ Partial Public Class frmGoodInOut
             If TypeGroupsFlag AndAlso Not IsDBNull(.Item("TGCode")) Then cmbTypeGroups.SelectedValue = .Item("TGCode") : txtTypeGroups.Text = .Item("TGCode")
             If dcmSubType.Visible AndAlso Not IsDBNull(.Item("SubRDTypeNo")) Then dcmSubType.SelectedValue = .Item("SubRDTypeNo")
         End With
-        rs = JMPUB.SQLLib.SelectX("SELECT TOP 1 AutoDocNo FROM GoodRecDlvV WHERE idRD = " & idRD)
-        tempDocNo.Text = IIf(rs.Rows.Count = 0, "", JMPUB.Tools.NullCheck(rs.Rows(0)(0), ""))
-        rs = JMPUB.SQLLib.SelectX("SELECT TOP 1 BaseInv, BaseYear, BaseNo FROM GoodRecDlv WHERE idRD = " & idRD)
+        fillDocNo(Nothing)
+        rs = DevTools.ParamSelect("SELECT TOP 1 BaseInv, BaseYear, BaseNo FROM GoodRecDlv WHERE idRD = @p0", Nothing, idRD)
         If rs.Rows.Count > 0 Then
             BaseInv.Text = JMPUB.Tools.NullCheck(rs.Rows(0)("BaseInv"), "")
             BaseYear.Text = JMPUB.Tools.NullCheck(rs.Rows(0)("BaseYear"), "")
@@ -234,5 +233,31 @@ Partial Public Class frmGoodInOut
         GetDataItems(3)
         ChangeFlag = False
         set_state(JMPUB.Pub1.enmScreenState.ssfterSave)
+    End Sub
+    Private Enum SYSTEM_ID
+        SID_Acc = 3
+    End Enum
+    ''' <summary>Search code of detail accounts (frmDescSearch code 3).</summary>
+    Private Const cdtlev As JMPUB.Pub1.enmSearchCode = 3
+
+    ''' <summary>Voucher number of the document idRD into tempDocNo.</summary>
+    Private Sub fillDocNo(ByVal Owntrans As IDbTransaction)
+        Dim rs As DataTable = DevTools.ParamSelect("SELECT TOP 1 AutoDocNo FROM GoodRecDlvV WHERE idRD = @p0", Owntrans, idRD)
+        tempDocNo.Text = IIf(rs.Rows.Count = 0, "", JMPUB.Tools.NullCheck(rs.Rows(0)(0), ""))
+    End Sub
+
+    ''' <summary>Colours yellow each row whose goods code (column 5) is in another row too, the others white.</summary>
+    Private Sub GoodDubl()
+        For r As Integer = vsfGoodList.FixedRows To vsfGoodList.Rows - 1
+            Dim g As String = Trim(vsfGoodList.TextMatrix(r, 5)), d As Boolean = False
+            For c As Integer = vsfGoodList.FixedRows To vsfGoodList.Rows - 1
+                If g <> "" And c <> r And Trim(vsfGoodList.TextMatrix(c, 5)) = g Then d = True
+            Next
+            vsfGoodList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, r, 1, r, vsfGoodList.Cols - 1) = IIf(d, Color.Yellow, Color.White)
+        Next
+    End Sub
+
+    Private Sub DisplayError()
+        JMPUB.Message.Msg(Err.Description, MsgBoxStyle.OkOnly)
     End Sub
 End Class

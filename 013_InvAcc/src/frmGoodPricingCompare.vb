@@ -630,4 +630,13 @@ L0:
             GridrdView.OptionsView.AllowCellMerge = False
         End If
     End Sub
+
+    Private Sub CmdExport_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Dim SaveFFD As New SaveFileDialog
+        SaveFFD.Filter = "Excel files (*.xlsx)|*.xlsx"
+        SaveFFD.Title = "ذخیره فایل اکسل"
+        SaveFFD.OverwritePrompt = True
+        If SaveFFD.ShowDialog() = DialogResult.OK Then GridRDView.ExportToXlsx(SaveFFD.FileName)
+        SaveFFD.Dispose()
+    End Sub
 End Class

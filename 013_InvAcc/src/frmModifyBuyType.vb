@@ -8,6 +8,8 @@ Imports JMPUB
 ''' </summary>
 Friend Class frmModifyBuyType
     Inherits DevExpress.XtraEditors.XtraForm
+    ''' <summary>Rights code of cost management (frmUpdateStandardFee checks it as well).</summary>
+    Private Const In_ManageCost As Integer = 110
     Dim sqlstring As String
 
     Dim UserAcR As Pub1.typAccess

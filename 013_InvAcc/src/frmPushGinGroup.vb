@@ -30,7 +30,7 @@ Friend Class frmPushGinGroup
     Private Sub frmPushGinGroup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cmbGroup.DisplayMember = "name"
         cmbGroup.ValueMember = "groupid"
-        cmbGroup.DataSource = SQLLib.UseX("z_reportgroup", "systemid = " & JMPUB.Pub1.objConnect.SystemCode & " and groupid <> " & GroupId, Nothing, "name")
+        cmbGroup.DataSource = DevTools.ParamSelect("SELECT groupid, name FROM z_reportgroup WHERE systemid = @p0 AND groupid <> @p1 ORDER BY name", Nothing, JMPUB.Pub1.objConnect.SystemCode, GroupId)
     End Sub
 
     Private Sub Check1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Check1.CheckedChanged
@@ -38,7 +38,7 @@ Friend Class frmPushGinGroup
     End Sub
 
     Private Sub okbutton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles okbutton.Click
-        Dim target As String = "null"
+        Dim target As Object = Nothing
         If Not Check1.Checked Then
             If cmbGroup.SelectedIndex = -1 Then Exit Sub
             ' A group cannot go under itself or one of its own subgroups.
@@ -48,20 +48,17 @@ Friend Class frmPushGinGroup
                     MsgBox("گروه را نمي توان به زيرگروه خودش منتقل كرد.")
                     Exit Sub
                 End If
-                Dim t As DataTable = SQLLib.SelectX("select parentid from z_reportgroup where groupid = " & CInt(p))
+                Dim t As DataTable = DevTools.ParamSelect("select parentid from z_reportgroup where groupid = @p0", Nothing, CInt(p))
                 If t.Rows.Count = 0 Then Exit Do
                 p = t.Rows(0)("parentid")
             Loop
-            target = CStr(cmbGroup.SelectedValue)
+            target = CInt(cmbGroup.SelectedValue)
         End If
-        If SQLLib.ExecuteX("update z_reportgroup set parentid = " & target & " where groupid = " & GroupId, False) < 0 Then
-            DevTools.QueryErrors()
-            Exit Sub
-        End If
+        If DevTools.ParamExec("update z_reportgroup set parentid = @p0 where groupid = @p1", target, GroupId) < 0 Then Exit Sub
         Dim af As frmReports = System.Windows.Forms.Application.OpenForms.Item("frmReports")
         If af IsNot Nothing Then
             Dim n() As System.Windows.Forms.TreeNode = af.reportTree.Nodes.Find("N" & GroupId, True)
-            Dim d() As System.Windows.Forms.TreeNode = af.reportTree.Nodes.Find(IIf(target = "null", "root", "N" & target), True)
+            Dim d() As System.Windows.Forms.TreeNode = af.reportTree.Nodes.Find(If(target Is Nothing, "root", "N" & target), True)
             If n.Length > 0 And d.Length > 0 Then
                 n(0).Remove()
                 d(0).Nodes.Add(n(0))

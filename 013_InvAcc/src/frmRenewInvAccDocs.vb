@@ -85,7 +85,7 @@ Public Class frmRenewInvAccDocs
         End If
         If Not Long.TryParse(TxtAstAccCodeAmani.Text, accCode) Then Exit Sub
         cond = " AstAccCode = " & accCode & " "
-        db = Use("A_AstAccIdent", cond)
+        db = UseX("A_AstAccIdent", cond)
         If db.Rows.Count() = 0 Then GoTo 1299
         TxtAstAmaniDesc.Text = db.Rows(0).Item("AstAccDesc")
 1299:
@@ -106,7 +106,7 @@ Public Class frmRenewInvAccDocs
         End If
         If Not Long.TryParse(TxtAstAccCodeGati.Text, accCode) Then Exit Sub
         cond = " AstAccCode = " & accCode & " "
-        db = Use("A_AstAccIdent", cond)
+        db = UseX("A_AstAccIdent", cond)
         If db.Rows.Count() = 0 Then GoTo 1299
         TxtAstGatiDesc.Text = db.Rows(0).Item("AstAccDesc")
 1299:

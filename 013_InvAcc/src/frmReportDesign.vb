@@ -4,6 +4,12 @@ Imports JMPUB
 Partial Friend Class frmReportDesign
     Inherits DevExpress.XtraEditors.XtraForm
     Dim Cstate As Short
+    Private Enum SOMode As Short
+        mdResult = 1
+        mdSingleResult
+        mdNew
+        mdEdit
+    End Enum
     Dim NewReport As Boolean
     Dim loadingFlag As Boolean
     Dim preContent As String

@@ -532,7 +532,7 @@ L0:
 
     Private Sub RTG_pop_Modify_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTG_pop_Modify.Click
         mjlReports.RTG_pop_Modify()
-        Dim t As DataTable = UseX("z_reportgroup", "groupid = " & Val(Mid(CurNode.Name, 2)))
+        Dim t As DataTable = DevTools.ParamSelect("select name from z_reportgroup where groupid = @p0", Nothing, CInt(Val(Mid(CurNode.Name, 2))))
         If t.Rows.Count > 0 Then CurNode.Text = t.Rows(0)("name")
     End Sub
 

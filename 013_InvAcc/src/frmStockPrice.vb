@@ -4,6 +4,11 @@ Imports JMPUB.Tools
 
 Partial Friend Class frmStockPrice
     Inherits DevExpress.XtraEditors.XtraForm
+    Private ReadOnly Property SYearDate As String
+        Get
+            Return NtoD(objYear.StartDate)
+        End Get
+    End Property
     Private Sub cmdExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdExit.Click
         Me.Close()
     End Sub

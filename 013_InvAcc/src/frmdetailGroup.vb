@@ -262,7 +262,7 @@ Friend Class frmdetailGroup
             If currentNode.Name <> "R0" Then
                 Dim rec As DataTable
                 rec = JMPUB.SQLLib.useX("A_detailGroup", "groupId=" & Mid(currentNode.Name, 2), Nothing, "", 0, 200, False, 3600)
-                Dim frm As New frmCompany
+                Dim frm As frmCompany = Application.OpenForms.Item("frmCompany")
                 frm.detailGroupCode.Text = rec.Rows(0).Item("groupCode")
                 frm.detailGroupName.Text = rec.Rows(0).Item("groupName")
 
