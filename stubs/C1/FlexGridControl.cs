@@ -556,10 +556,10 @@ namespace C1.Win.C1FlexGrid
             switch (k & Keys.KeyCode) { case Keys.Up: case Keys.Down: case Keys.Left: case Keys.Right: case Keys.Home: case Keys.End: case Keys.PageUp: case Keys.PageDown: return true; case Keys.Enter: return KeyActionEnter != KeyActionEnum.None; case Keys.Tab: return KeyActionTab != KeyActionEnum.None; }
             return base.IsInputKey(k);
         }
-        protected override void OnKeyDown(KeyEventArgs e)
+        protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) Navigate(e); }
+        void Navigate(KeyEventArgs e)
         {
-            base.OnKeyDown(e);
-            if (e.Handled || row < 0) return;
+            if (row < 0) return;
             int r = row, c = col; bool ext = e.Shift && SelectionMode != SelectionModeEnum.Cell;
             int rs = ext ? rowSel : row, cs = ext ? colSel : col;
             switch (e.KeyCode)
@@ -681,9 +681,9 @@ namespace C1.Win.C1FlexGrid
             switch (e.KeyCode)
             {
                 case Keys.Escape: FinishEditing(true); Focus(); e.Handled = true; break;
-                case Keys.Enter: if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(Keys.Enter)); } e.Handled = true; e.SuppressKeyPress = true; break;
-                case Keys.Tab: if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(e.KeyData)); } e.Handled = true; break;
-                case Keys.Up: case Keys.Down: if (!combo && !(sender is ComboBox)) { if (FinishEditing(false)) { Focus(); OnKeyDown(new KeyEventArgs(e.KeyData)); } e.Handled = true; } break;
+                case Keys.Enter: if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(Keys.Enter)); } e.Handled = true; e.SuppressKeyPress = true; break;
+                case Keys.Tab: if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(e.KeyData)); } e.Handled = true; break;
+                case Keys.Up: case Keys.Down: if (!combo && !(sender is ComboBox)) { if (FinishEditing(false) && editor == null) { Focus(); Navigate(new KeyEventArgs(e.KeyData)); } e.Handled = true; } break;
             }
         }
         void Editor_KeyPress(object sender, KeyPressEventArgs e)
@@ -792,6 +792,12 @@ namespace C1.Win.C1FlexGrid
                 if (fullMatch ? string.Equals(d, s, cmp) : d.StartsWith(s, cmp)) return r;
                 if (!fullMatch && GetDataDisplay(r, col).StartsWith(s, cmp)) return r;
             }
+            return -1;
+        }
+        public int FindRowRegex(string pattern, int rowStart, int col, bool wrap)
+        {
+            var re = new Regex(pattern);
+            for (int i = 0, n = rows.Count; i < (wrap ? n : n - Math.Max(0, rowStart)); i++) { int r = (Math.Max(0, rowStart) + i) % n; if (re.IsMatch(GetDataDisplay(r, col))) return r; }
             return -1;
         }
         public int FindRow(object value, int rowStart, string col, bool caseSensitive, bool fullMatch, bool wrap) => FindRow(value, rowStart, ColIndexOf(col), caseSensitive, fullMatch, wrap);
@@ -973,6 +979,13 @@ namespace C1.Win.C1FlexGrid
                 yield return line;
             }
         }
+        public void WriteXml(string file)
+        {
+            var doc = new System.Xml.Linq.XElement("C1FlexGrid", new System.Xml.Linq.XAttribute("Rows", rows.Count), new System.Xml.Linq.XAttribute("Cols", cols.Count),
+                Enumerable.Range(0, rows.Count).Select(r => new System.Xml.Linq.XElement("Row", new System.Xml.Linq.XAttribute("Index", r),
+                    Enumerable.Range(0, cols.Count).Where(c => GetData(r, c) != null && !(GetData(r, c) is DBNull)).Select(c => new System.Xml.Linq.XElement("Cell", new System.Xml.Linq.XAttribute("Col", c), Convert.ToString(GetData(r, c), CultureInfo.InvariantCulture))))));
+            doc.Save(file);
+        }
         public void LoadGrid(string file, FileFormatEnum format) => LoadGrid(file, format, FileFlags.None, Encoding.UTF8);
         public void LoadGrid(string file, FileFormatEnum format, FileFlags flags) => LoadGrid(file, format, flags, Encoding.UTF8);
         public void LoadGrid(string file, FileFormatEnum format, FileFlags flags, Encoding enc)
@@ -1006,7 +1019,6 @@ namespace C1.Win.C1FlexGrid
         }
         public void SaveExcel(string file) => SaveExcel(file, null, FileFlags.None);
         public void SaveExcel(string file, FileFlags flags) => SaveExcel(file, null, flags);
-        public void SaveExcel(string file, string sheet) => SaveExcel(file, sheet, FileFlags.None);
         public void SaveExcel(string file, string sheet, FileFlags flags) => XlFile.Save(this, file, sheet, flags);
         public void LoadExcel(string file) => LoadExcel(file, null, FileFlags.None);
         public void LoadExcel(string file, FileFlags flags) => LoadExcel(file, null, flags);
@@ -1017,6 +1029,12 @@ namespace C1.Win.C1FlexGrid
         // ---- printing: the visible cells as a text page
         public PrintDocumentGridSettings PrintParameters { get; } = new PrintDocumentGridSettings();
         public bool PrintGrid(string docName) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        public bool PrintGrid(string docName, bool showDialog) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        public bool PrintGrid(string docName, bool showDialog, int orientation, int marginLR, int marginTB)
+        {
+            var ps = PrintParameters.PrintDocument.DefaultPageSettings; ps.Landscape = orientation == 2;
+            return PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
+        }
         public bool PrintGrid(string docName, PrintGridFlags flags) => PrintGrid(docName, flags, "", "");
         public bool PrintGrid(string docName, PrintGridFlags flags, string header, string footer)
         {

@@ -171,6 +171,25 @@ class TdsSession
     readonly Dictionary<int, Smp> smp = new();
     bool mars;
     readonly Smp plain = new();
+    readonly Queue<byte[]> stash = new();
+    int curSid; long lastCheck;
+
+    // Called while a request runs: has the client sent an attention (cancel) for it?
+    bool Attention()
+    {
+        long now = Environment.TickCount64;
+        if (now - lastCheck < 100) return false;
+        lastCheck = now;
+        while (s.DataAvailable)
+        {
+            var (sid, pkt) = ReadPacket();
+            if (pkt == null) return false;
+            if (pkt[0] == 6 && sid == curSid) return true;
+            if (mars) { var st = smp[sid]; st.In.InsertRange(0, pkt); } else stash.Enqueue(pkt);
+            if (mars) break;
+        }
+        return false;
+    }
 
     (int sid, int type, byte[] data, bool reset)? ReadMessage()
     {
@@ -195,6 +214,7 @@ class TdsSession
                     var i = kv.Value.In;
                     if (i.Count >= 8 && i.Count >= ((i[2] << 8) | i[3])) { int n = (i[2] << 8) | i[3]; var p = i.GetRange(0, n).ToArray(); i.RemoveRange(0, n); return (kv.Key, p); }
                 }
+            if (stash.Count > 0) return (0, stash.Dequeue());
             var first = new byte[1];
             if (!ReadFull(first, 1)) return (0, null);
             if (first[0] == 0x53) { mars = true; if (!ReadSmp()) return (0, null); continue; }
@@ -271,23 +291,32 @@ class TdsSession
                 var m = ReadMessage();
                 if (m == null) break;
                 var (sid, type, data, reset) = m.Value;
-                var w = new TdsWriter();
-                if (reset && Eng != null) Eng.Reset();
-                switch (type)
+                var w = new TdsWriter(); curSid = sid;
+                try
                 {
-                    case 0x12: PreLogin(data, w); break;
-                    case 0x10: if (!Login(data, w)) { Send(sid, 4, w.Ms.ToArray()); return; } break;
-                    case 0x01: Batch(data, w); break;
-                    case 0x03: Rpc(data, w); break;
-                    case 0x0E: TranMgr(data, w); break;
-                    case 0x06: w.Done(0xFD, 0x20, 0); break;
-                    default: w.Message(true, 50000, 1, 16, "Unsupported TDS message " + type, "", 1); w.Done(0xFD, 2, 0); break;
+                    if (reset && Eng != null) Eng.Reset();
+                    switch (type)
+                    {
+                        case 0x12: PreLogin(data, w); break;
+                        case 0x10: if (!Login(data, w)) { Send(sid, 4, w.Ms.ToArray()); return; } break;
+                        case 0x01: Batch(data, w); break;
+                        case 0x03: Rpc(data, w); break;
+                        case 0x0E: TranMgr(data, w); break;
+                        case 0x06: w.Done(0xFD, 0x20, 0); break;
+                        default: w.Message(true, 50000, 1, 16, "Unsupported TDS message " + type, "", 1); w.Done(0xFD, 2, 0); break;
+                    }
+                }
+                catch (Exception e) when (e is not IOException && e is not SocketException)
+                {
+                    Console.Error.WriteLine(e);
+                    w = new TdsWriter(); w.Message(true, 50000, 1, 16, e.Message, "", 1); w.Done(0xFD, 2, 0);
                 }
                 Send(sid, 4, w.Ms.ToArray());
             }
         }
         catch (IOException) { }
         catch (SocketException) { }
+        catch (Exception e) { Console.Error.WriteLine(e); }
         finally { Eng?.Close(); s.Close(); }
     }
 
@@ -314,7 +343,7 @@ class TdsSession
         string Field(int at) { int o = BitConverter.ToUInt16(d, at), n = BitConverter.ToUInt16(d, at + 2); return Encoding.Unicode.GetString(d, o, n * 2); }
         string user = Field(40), db = Field(68);
         if (db == "") db = "master";
-        try { Eng = new Engine(db, user); }
+        try { Eng = new Engine(db, user) { Cancelled = Attention }; }
         catch (Exception e)
         {
             w.Message(true, 4060, 1, 11, $"Cannot open database \"{db}\" requested by the login. The login failed. ({e.Message})", "", 1);
@@ -340,7 +369,8 @@ class TdsSession
         if (NewHeaders) r.SkipAllHeaders();
         string sql = Encoding.Unicode.GetString(d, r.P, d.Length - r.P);
         var o = new Output(w, this);
-        Eng.RunBatch(sql, null, o);
+        try { Eng.RunBatch(sql, null, o); }
+        catch (CancelledException) { w.Ms.SetLength(0); w.Done(0xFD, 0x20, 0); return; }
         o.Finish(false);
     }
 
@@ -359,7 +389,9 @@ class TdsSession
             while (!r.End && r.B[r.P] != 0x80 && r.B[r.P] != 0xFF && r.B[r.P] != 0xFE)
                 ps.Add(ReadParam(r));
             var o = new Output(w, this);
-            var outs = Eng.RunRpc(name, ps, o, out int? status);
+            Dictionary<string, object> outs; int? status;
+            try { outs = Eng.RunRpc(name, ps, o, out status); }
+            catch (CancelledException) { w.Ms.SetLength(0); w.Done(0xFD, 0x20, 0); return; }
             o.Flush();
             if (status != null) { w.U8(0x79); w.I32(status.Value); }
             for (int i = 0; i < ps.Count; i++)
@@ -531,6 +563,7 @@ class Output
     public int Depth;
     public List<object[]> Capture;
     bool error;
+    public bool HadError => error;
     public Output(TdsWriter w, TdsSession s) { this.w = w; sess = s; }
     public void Result(List<Col> cols, List<object[]> rows, bool hasCount)
     {
@@ -557,6 +590,8 @@ class Output
     public void Flush() { }
     public void Finish(bool proc) => w.Done(proc ? 0xFE : 0xFD, error ? 2 : 0, 0);
 }
+
+class CancelledException : Exception { }
 
 class SqlError : Exception
 {

@@ -122,7 +122,7 @@ class Translated
     public List<string> Assign = new();
     public string Into;
     public HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
-    public Dictionary<int, string> Hints = new();
+    public Dictionary<int, string> Hints = new(), Weak = new();
     public bool Star;
 }
 
@@ -192,15 +192,16 @@ class Translator
         string limit = null, alias = null;
         bool inList = false;
         bool itemStart = false;
-        int item = 0, itemOps = 0, itemStartPiece = 0; string itemCast = null; bool listDone = false;
+        int item = 0, itemOps = 0, itemStartPiece = 0; string itemCast = null, itemWeak = null; bool listDone = false;
         void EndItem()
         {
             if (top && !listDone && itemOps == 1 && itemCast != null) cur.Hints[item] = itemCast;
+            if (top && !listDone && itemOps == 1 && itemWeak != null) cur.Weak[item] = itemWeak;
             var ps = pieces.Skip(itemStartPiece).Where(p => p.s != ",").ToList();
             bool named = ps.Any(p => p.s.Equals("AS", StringComparison.OrdinalIgnoreCase) || p.s.StartsWith("AS \"")) || (ps.Count >= 2 && ps[^1].k == 0 && ps[^2].k == 0);
             bool col = ps.Count == 1 && (ps[0].s.EndsWith("*") || ps[0].k == 0) && (char.IsLetter(ps[0].s[0]) || ps[0].s[0] is '"' or '_' || ps[0].s.EndsWith("*")) && !ps[0].s.Contains('(');
             if (top && !listDone && !named && !col && ps.Count > 0) { pieces.Add(("AS \"\"", 3)); }
-            item++; itemOps = 0; itemCast = null; itemStartPiece = pieces.Count;
+            item++; itemOps = 0; itemCast = itemWeak = null; itemStartPiece = pieces.Count;
         }
         for (int i = 0; i < ns.Count; i++)
         {
@@ -245,12 +246,13 @@ class Translator
                 if (alias != null) { pieces.Add(("AS " + Quote(alias), 3)); alias = null; }
                 itemStart = true; EndItem(); pieces.Add((",", 3)); itemStartPiece = pieces.Count; continue;
             }
-            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT")))
+            if ((t.K == K.Word || t.K == K.Name || t.K == K.QId) && next != null && next.Group && !IsHintGroup(next) && (!Keywords.Contains(t.V) || t.Is("LEFT") || t.Is("RIGHT") || (t.Is("UPDATE") && i > 0)))
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
-                lastCast = null;
-                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++;
-                if (inList) { itemOps++; itemCast = lastCast; }
+                lastCast = lastWeak = null;
+                var callText = table ? null : Call(t, next.Kids);
+                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : callText, 0)); i++;
+                if (inList) { itemOps++; itemCast = lastCast; itemWeak = lastWeak ?? WeakType(t.Last); }
                 continue;
             }
             if (inList && t.K == K.Op) itemOps++;
@@ -259,10 +261,14 @@ class Translator
                 case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
                 case K.QId: pieces.Add((Quote(t.V), 0)); break;
                 case K.Name: pieces.Add((NameSql(t), 0)); break;
-                case K.Str: pieces.Add(("'" + t.V.Replace("'", "''") + "'", 0)); break;
+                case K.Str:
+                    bool asAlias = i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && ns[i - 1].T.Is("AS");
+                    pieces.Add(("'" + t.V.Replace("'", "''") + "'" + (asAlias ? "" : " COLLATE TSQL"), 0)); break;
                 case K.Num: pieces.Add((t.V, 0)); break;
                 case K.Blob: pieces.Add(("X'" + (t.V.Length % 2 == 1 ? "0" : "") + t.V + "'", 0)); break;
-                case K.Var: pieces.Add((VarSql(t.V), 0)); break;
+                case K.Var:
+                    if (inList && t.V.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) { itemOps++; itemCast = "decimal(38,0)"; }
+                    pieces.Add((VarSql(t.V), 0)); break;
                 case K.Op:
                     pieces.Add((t.V == "!<" ? ">=" : t.V == "!>" ? "<=" : t.V, t.V == "+" ? 1 : t.V == "-" ? 2 : t.V is "*" or "/" or "%" ? 4 : 3)); break;
             }
@@ -281,19 +287,26 @@ class Translator
         void Flush()
         {
             if (seg.Count == 0) return;
-            bool plus = false;
+            bool plus = false, div = seg.Any(p => p.k == 4 && p.s == "/");
             for (int j = 1; j < seg.Count; j++) if (seg[j].k == 1 && seg[j - 1].k == 0) plus = true;
-            if (!plus) { foreach (var p in seg) sb.Append(p.s).Append(' '); seg.Clear(); return; }
-            string acc = null, op = null; var term = new StringBuilder();
+            if (!plus && !div) { foreach (var p in seg) sb.Append(p.s).Append(' '); seg.Clear(); return; }
+            string acc = null, op = null; var term = new List<(string s, int k)>();
             void Term()
             {
-                string x = term.ToString().Trim(); term.Clear();
-                acc = acc == null ? x : op == "+" ? $"tsql_add({acc}, {x})" : $"({acc}) - ({x})";
+                string t = null, gop = null, pend = "";
+                foreach (var p in term)
+                {
+                    if (p.k == 4) gop = p.s;
+                    else if (p.k != 0) pend += p.s + " ";
+                    else { var x = pend + p.s; pend = ""; t = t == null ? x : gop == "/" ? $"tsql_div({t}, {x})" : $"({t}) {gop} {x}"; }
+                }
+                term.Clear(); t = (t ?? "") + (pend != "" ? " " + pend : "");
+                acc = acc == null ? t : op == "+" ? $"tsql_add({acc}, {t})" : $"({acc}) - ({t})";
             }
             for (int j = 0; j < seg.Count; j++)
             {
-                if ((seg[j].k == 1 || seg[j].k == 2) && j > 0 && seg[j - 1].k == 0 && term.Length > 0) { Term(); op = seg[j].s; }
-                else term.Append(seg[j].s).Append(' ');
+                if ((seg[j].k == 1 || seg[j].k == 2) && j > 0 && seg[j - 1].k == 0 && term.Count > 0) { Term(); op = seg[j].s; }
+                else term.Add(seg[j]);
             }
             Term();
             sb.Append(acc).Append(' '); seg.Clear();
@@ -327,6 +340,9 @@ class Translator
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
         if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
+        if (parts.Count >= 2 && parts[0].Equals("tempdb", StringComparison.OrdinalIgnoreCase) && parts[^1].ToLowerInvariant() is "sysobjects" or "objects" or "tables") return "\"tempdb_sysobjects\"";
+        if (parts.Count == 3 && (parts[1].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[1].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) parts.RemoveAt(0);
+        if (parts.Count == 3 && parts[0] != "" && parts[1] == "" && parts[2].StartsWith("sp_")) parts.RemoveAt(0);
         if (parts.Count == 3)
         {
             var db = eng.AttachDb(parts[0]);
@@ -348,29 +364,50 @@ class Translator
 
     public static string TypeText(List<Node> ns) => string.Concat(ns.Select(n => n.Group ? "(" + string.Join(",", Args(n.Kids).Select(a => TypeText(a))) + ")" : n.T.V));
 
-    string lastCast;
+    string lastCast, lastWeak;
+    // The type SQL Server gives a function's result, for result columns that have no value to tell.
+    static string WeakType(string fn) => fn.ToLowerInvariant() switch
+    {
+        "count" or "len" or "charindex" or "datediff" or "datepart" or "year" or "month" or "day" or "row_number" or "rank" or "patindex" => "int",
+        "sum" or "avg" or "round" or "abs" => "float",
+        "getdate" or "dateadd" or "sysdatetime" => "datetime",
+        "isnull" or "coalesce" or "min" or "max" or "iif" or "nullif" => null,
+        _ => "nvarchar"
+    };
     string Call(Tok name, List<Node> kids)
     {
+        var r = CallText(name, kids, out var cast, out var weak);
+        lastCast = cast; lastWeak = weak;
+        return r;
+    }
+
+    string CallText(Tok name, List<Node> kids, out string cast, out string weak)
+    {
+        cast = weak = null;
         string fn = name.Last;
         var args = Args(kids);
         if (name.K == K.Name && name.Parts.Count >= 2)
         {
             var kind = eng.RoutineKind(fn);
-            if (kind == "FN") return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
+            if (kind == "FN" || (kind == null && !Funcs.ContainsKey(fn) && name.Parts.Count == 2 && name.Parts[0].V.Equals("dbo", StringComparison.OrdinalIgnoreCase))) return $"tsql_udf('{fn.Replace("'", "''")}'" + string.Concat(args.Select(a => ", " + Emit(a, false))) + ")";
             if (kind == "IF" || kind == "TF") return Quote(eng.Materialize(fn, args.Select(a => Emit(a, false)).ToList(), cur));
         }
+        if (fn.ToLowerInvariant() is "scope_identity" or "ident_current") cast = "decimal(38,0)";
+        if (fn.ToLowerInvariant() is "isnull" or "coalesce" && args.Count > 1 && args[^1].Count == 1 && args[^1][0].T is { } lt)
+            weak = lt.K == K.Str ? "nvarchar" : lt.K == K.Num ? (lt.V.Contains('.') ? "float" : "int") : null;
         switch (fn.ToLowerInvariant())
         {
+            case "update": return $"tsql_updated('{TypeText(kids)}')";
             case "cast":
                 {
                     int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
                     if (at < 0) break;
-                    lastCast = TypeText(kids.Skip(at + 1).ToList());
+                    cast = TypeText(kids.Skip(at + 1).ToList());
                     return $"tsql_convert('{TypeText(kids.Skip(at + 1).ToList())}', {Emit(kids.Take(at).ToList(), false)})";
                 }
             case "convert":
                 if (args.Count < 2) break;
-                lastCast = TypeText(args[0]);
+                cast = TypeText(args[0]);
                 return $"tsql_convert('{TypeText(args[0])}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
             case "dateadd": case "datediff": case "datepart": case "datename":
                 if (args.Count < 2) break;
