@@ -2,7 +2,7 @@
 Imports System.Globalization
 
 Public Module Tools
-    Public Function NullCheck(ByVal Value As Object, ByVal DefaultValue As Object) As Object
+    Public Function NullCheck(ByVal Value As Object, Optional ByVal DefaultValue As Object = "") As Object
         If IsNothing(Value) OrElse IsDBNull(Value) Then Return DefaultValue
         Return Value
     End Function
@@ -133,6 +133,11 @@ Public Module Tools
                 If C.HasChildren And GroupTag = "" Then GroupEnaDisa(C, GroupTag, Enable, ExceptTag) Else C.Enabled = Enable
             End If
         Next
+    End Sub
+
+    ' Enables (or disables) all the controls of the form.
+    Public Sub DEFrm(ByVal Frm As Form, ByVal Enable As Boolean)
+        GroupEnaDisa(Frm, "", Enable)
     End Sub
 
     ' The form state the user may enter for a record of OldUser: None when refused, View when it is another's record.
