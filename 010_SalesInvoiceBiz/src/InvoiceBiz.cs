@@ -1,5 +1,5 @@
 using System.Data;
-using System.Data;
+using JMPUB;
 
     namespace SalesInvoice.Biz
     {
@@ -19,6 +19,7 @@ using System.Data;
                     sql1 = string.Format("Update Fact Set PrintCount = 1 Where FactNo ={0}  AND FactDate = {1}", factNo, factDate);
                 else
                     sql1 = string.Format("Update Fact Set PrintCount = PrintCount + 1 Where FactNo ={0} AND FactDate = {1}", factNo, factDate);
+                Utility.ExecuteNonQuery(Utility.cnn, CommandType.Text, sql1);
             }
         }
 }

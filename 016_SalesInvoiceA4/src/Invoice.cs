@@ -19,7 +19,7 @@ namespace SalesInvoiceA4
         int? factNo = 0, factDate = 0;
         public Invoice(System.Data.DataTable dt, int Mode, string companyName)
         {
-            SalesInvoiceA4.DataInvoice obj = new DataInvoice();
+            global::SalesInvoiceA4.DataInvoice obj = new DataInvoice();
             // In both modes, LoadData is called with copy number 1 and 2 to build the two data
             // sets. The resulting documents are then interleaved page by page.
             if (Mode == 1)
