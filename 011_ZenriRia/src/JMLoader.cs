@@ -106,7 +106,7 @@ public class JMLoader
 		RecCurrentVersion[0][sql] = MinorVersion;
 		// NullCheck swaps a null version field for 0 before it is compared with C.Major and
 		// C.Minor.
-		if(Conversions.ToBoolean(Operators.OrObject(Operators.CompareObjectNotEqual(Tools.NullCheck(ref MajorVersion, ref tempForEach), C.Major, false), Operators.CompareObjectNotEqual(Tools.NullCheck(ref MinorVersion, ref tempForEach2), C.Minor, false))))
+		if(Conversions.ToBoolean(Operators.OrObject(Operators.CompareObjectNotEqual(Tools.NullCheck(MajorVersion, tempForEach), C.Major, false), Operators.CompareObjectNotEqual(Tools.NullCheck(MinorVersion, tempForEach2), C.Minor, false))))
 		{
 
 			return true;
@@ -148,7 +148,7 @@ public class JMLoader
 
 
 		// If SysCode has no row, mvarsystemType keeps its previous value.
-		A = ZenriRia.Utility.DataAdapter(" Select SysType From dbo.Z_Systems Where SysCode = " + JMPUB.Pub1.mvarSystemCode);
+		A = Utility.DataAdapter(" Select SysType From dbo.Z_Systems Where SysCode = " + JMPUB.Pub1.mvarSystemCode);
 
         if (A.Rows.Count > 0)
 			JMPUB.Pub1.mvarsystemType = short.Parse(A.Rows[0]["SysType"].ToString());
@@ -157,7 +157,7 @@ public class JMLoader
 
 		// Doubling single quotes keeps a quote in the user ID inside the SQL literal; a null ID is
 		// treated as "".
-		B = ZenriRia.Utility.DataAdapter("select * from Z_PassWord_V1 where UserID =  '" + (JMPUB.Pub1.MyUserID ?? "").Replace("'", "''") + "' ");
+		B = Utility.DataAdapter("select * from Z_PassWord_V1 where UserID =  '" + (JMPUB.Pub1.MyUserID ?? "").Replace("'", "''") + "' ");
 
 
 
@@ -212,7 +212,7 @@ public class JMLoader
 			}
 
 
-			A = ZenriRia.Utility.DataAdapter(" select * from z_systems where syscode = " + JMPUB.Pub1.mvarSystemCode);
+			A = Utility.DataAdapter(" select * from z_systems where syscode = " + JMPUB.Pub1.mvarSystemCode);
 
             if (A.Rows.Count == 0)
             {
@@ -226,7 +226,7 @@ public class JMLoader
             // This branch uses objConnect.DeveloperFlag, not mvarDeveloperFlag set above.
             if (!JMPUB.Pub1.objConnect.DeveloperFlag)
             {
-                JMPUB.Pub1.ABranch = ZenriRia.Utility.DataAdapter(" select distinct InvCode,InvName,[Address],InvType,DetailCode,invClass " + 
+                JMPUB.Pub1.ABranch = Utility.DataAdapter(" select distinct InvCode,InvName,[Address],InvType,DetailCode,invClass " + 
                                                               " from I_LimitInvUserType L " +
                                                               " where L.UserTypeCode = " + JMPUB.Pub1.objConnect.UserTypeCode + " AND  L.SysCode  = " + JMPUB.Pub1.objConnect.SystemCode +
                                                               " AND L.AllowFlag = 1 ");
@@ -235,7 +235,7 @@ public class JMLoader
             {
 
                 // Developers get every Inventory row without the per-user-type limits.
-                JMPUB.Pub1.ABranch = ZenriRia.Utility.DataAdapter(" select  InvCode,InvName,[Address],InvType,DetailCode,invClass " +
+                JMPUB.Pub1.ABranch = Utility.DataAdapter(" select  InvCode,InvName,[Address],InvType,DetailCode,invClass " +
                                                               " from Inventory ");
             }
 

@@ -42,7 +42,7 @@ namespace ZenriRia.DistributionSystem.Commercial
             this.btnOk = new Telerik.WinControls.UI.RadButton();
             this.label4 = new System.Windows.Forms.Label();
             this.txtName = new Janus.Windows.GridEX.EditControls.EditBox();
-            this.UCSupplier = new ZenriRia.DistributionSystem.Commercial.UCSelector();
+            this.UCSupplier = new ZenriRia.UCSelector();
             this.label3 = new System.Windows.Forms.Label();
             this.enddate = new ZenriRia.JALNETIXCalendar();
             this.startdate = new ZenriRia.JALNETIXCalendar();
@@ -195,7 +195,7 @@ namespace ZenriRia.DistributionSystem.Commercial
             this.UCSupplier.Size = new System.Drawing.Size(565, 22);
             this.UCSupplier.StrWhere = "";
             this.UCSupplier.TabIndex = 6;
-            this.UCSupplier.TableName = ZenriRia.DistributionSystem.Commercial.UCSelector.TableMainName.Supplier;
+            this.UCSupplier.TableName = ZenriRia.UCSelector.TableMainName.Supplier;
             this.UCSupplier.txtIDReadOnly = false;
             this.UCSupplier.Value = "";
             // 

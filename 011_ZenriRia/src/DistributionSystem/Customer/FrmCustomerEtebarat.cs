@@ -50,9 +50,9 @@ namespace ZenriRia.DistributionSystem.Customer
                 // Throws if the user code is not numeric.
                 int MyUserCode = int.Parse(Pub1.MyUserCode);
 
-                this.radMenuItem2.Enabled = BaseForm.MainPage.GetPermision(MyUserCode, (int)MainPage.EnumForms.Header, (int)MainPage.EnumTabelatColumn.DetailClass).IsWriteAll;
-                this.radMenuItem3.Enabled = BaseForm.MainPage.GetPermision(MyUserCode, (int)MainPage.EnumForms.Header, (int)MainPage.EnumTabelatColumn.DetailClass).IsWrite;
-                this.radMenuItem4.Enabled = BaseForm.MainPage.GetPermision(MyUserCode, (int)MainPage.EnumForms.Header, (int)MainPage.EnumTabelatColumn.DetailClass).IsDel;
+                this.radMenuItem2.Enabled = MainPage.GetPermision(MyUserCode, (int)MainPage.EnumForms.Header, (int)MainPage.EnumTabelatColumn.DetailClass).IsWriteAll;
+                this.radMenuItem3.Enabled = MainPage.GetPermision(MyUserCode, (int)MainPage.EnumForms.Header, (int)MainPage.EnumTabelatColumn.DetailClass).IsWrite;
+                this.radMenuItem4.Enabled = MainPage.GetPermision(MyUserCode, (int)MainPage.EnumForms.Header, (int)MainPage.EnumTabelatColumn.DetailClass).IsDel;
 
             }
             // The classtype=2 filter matches t.ClassType = 2 in LoadData, so every listed group

@@ -245,16 +245,16 @@ f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLite
             this.radMenuItem9 = new Telerik.WinControls.UI.RadMenuItem();
             this.label6 = new System.Windows.Forms.Label();
             this.txtOrderID = new System.Windows.Forms.TextBox();
-            this.ucVisitor = new ZenriRia.DistributionSystem.Sales.UCSelector();
-            this.ucCustomer = new ZenriRia.DistributionSystem.Sales.UCSelector();
-            this.ucDS = new ZenriRia.DistributionSystem.Sales.UCSelector();
+            this.ucVisitor = new ZenriRia.UCSelector();
+            this.ucCustomer = new ZenriRia.UCSelector();
+            this.ucDS = new ZenriRia.UCSelector();
             this.label3 = new System.Windows.Forms.Label();
             this.label4 = new System.Windows.Forms.Label();
             this.label5 = new System.Windows.Forms.Label();
             this.label1 = new System.Windows.Forms.Label();
             this.label2 = new System.Windows.Forms.Label();
-            this.startdate = new ZenriRia.IDMCalendar();
-            this.enddate = new ZenriRia.IDMCalendar();
+            this.startdate = new IDMCalendar();
+            this.enddate = new IDMCalendar();
             this.breezeTheme1 = new Telerik.WinControls.Themes.BreezeTheme();
             this.office2010BlueTheme1 = new Telerik.WinControls.Themes.Office2010BlueTheme();
             this.office2010BlueTheme2 = new Telerik.WinControls.Themes.Office2010BlueTheme();
@@ -394,7 +394,7 @@ f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLite
             this.ucVisitor.Size = new System.Drawing.Size(270, 22);
             this.ucVisitor.StrWhere = "";
             this.ucVisitor.TabIndex = 33;
-            this.ucVisitor.TableName = ZenriRia.DistributionSystem.Sales.UCSelector.TableMainName.Visitor;
+            this.ucVisitor.TableName = ZenriRia.UCSelector.TableMainName.Visitor;
             this.ucVisitor.txtIDReadOnly = false;
             this.ucVisitor.Value = "";
             // 
@@ -412,7 +412,7 @@ f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLite
             this.ucCustomer.Size = new System.Drawing.Size(278, 22);
             this.ucCustomer.StrWhere = "";
             this.ucCustomer.TabIndex = 32;
-            this.ucCustomer.TableName = ZenriRia.DistributionSystem.Sales.UCSelector.TableMainName.Customer;
+            this.ucCustomer.TableName = ZenriRia.UCSelector.TableMainName.Customer;
             this.ucCustomer.txtIDReadOnly = false;
             this.ucCustomer.Value = "";
             // 
@@ -430,7 +430,7 @@ f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLite
             this.ucDS.Size = new System.Drawing.Size(278, 22);
             this.ucDS.StrWhere = "";
             this.ucDS.TabIndex = 31;
-            this.ucDS.TableName = ZenriRia.DistributionSystem.Sales.UCSelector.TableMainName.Distribution;
+            this.ucDS.TableName = ZenriRia.UCSelector.TableMainName.Distribution;
             this.ucDS.txtIDReadOnly = false;
             this.ucDS.Value = "";
             // 

@@ -192,7 +192,7 @@ f.FactDate between  @FDate and @TDate" + (strwer??""));
                         parameters[4].Value = gridBasket.GetValue("FactNo").ToString();
                         parameters[4].ParameterName = "@FactNo";
                         parameters[4].SqlDbType = System.Data.SqlDbType.Int;
-                        Utility.ExecuteNonQuery(ZenriRia.Classes.Utility.cnn, CommandType.StoredProcedure, "Fact_DeleteNew", parameters);
+                        Utility.ExecuteNonQuery(Utility.cnn, CommandType.StoredProcedure, "Fact_DeleteNew", parameters);
                         if (Int32.Parse(parameters[0].Value.ToString()) == 0)
                         {
                             MessageBox.Show(parameters[1].Value.ToString()); return;
@@ -223,7 +223,7 @@ f.FactDate between  @FDate and @TDate" + (strwer??""));
                         parameters2[4].Value = gridBasket.GetValue("FactNo").ToString();
                         parameters2[4].ParameterName = "@FactNo";
                         parameters2[4].SqlDbType = System.Data.SqlDbType.Int;
-                        Utility.ExecuteNonQuery(ZenriRia.Classes.Utility.cnn, CommandType.StoredProcedure, "Fact_DeleteNew", parameters2);
+                        Utility.ExecuteNonQuery(Utility.cnn, CommandType.StoredProcedure, "Fact_DeleteNew", parameters2);
                         if (Int32.Parse(parameters2[0].Value.ToString()) == 0)
                         {
                             MessageBox.Show(parameters2[1].Value.ToString()); return;
@@ -241,7 +241,7 @@ f.FactDate between  @FDate and @TDate" + (strwer??""));
 
             if (!JMPUB.Pub1.objConnect.DeveloperFlag)
             {
-                radMenuItem4.Enabled = ZenriRia.BaseForm.MainPage.GetPermision(Page, 1, 522).IsDel == true ? true : false;
+                radMenuItem4.Enabled = MainPage.GetPermision(Page, 1, 522).IsDel == true ? true : false;
             }
 
         }
@@ -264,7 +264,7 @@ f.FactDate between  @FDate and @TDate" + (strwer??""));
                         ", " + gridBasket.GetValue("InvCode").ToString() + ", " + gridBasket.GetValue("FactNo").ToString() + " ) FactVuChapone    ORDER BY  FactVuChapone.FactNo ASC");
 
                         string strselect = "SELECT TOP 1 CompanyName  FROM Z_Config";
-                        DataTable dtt = ZenriRia.Classes.Utility.DataAdapter(strselect);
+                        DataTable dtt = Utility.DataAdapter(strselect);
                         string CompanyNamee = dtt.Rows[0]["CompanyName"].ToString();
 
                         SalesInvoiceA4.Invoice frm = new SalesInvoiceA4.Invoice(irr, 2, CompanyNamee);

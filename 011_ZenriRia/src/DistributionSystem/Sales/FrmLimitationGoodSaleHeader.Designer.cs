@@ -44,8 +44,8 @@ namespace ZenriRia.DistributionSystem.Sales
             this.radMenuItem9 = new Telerik.WinControls.UI.RadMenuItem();
             this.label1 = new System.Windows.Forms.Label();
             this.label2 = new System.Windows.Forms.Label();
-            this.startdate = new ZenriRia.DistributionSystem.Sales.IDMCalendar();
-            this.enddate = new ZenriRia.DistributionSystem.Sales.IDMCalendar();
+            this.startdate = new IDMCalendar();
+            this.enddate = new IDMCalendar();
             this.gridProd = new Janus.Windows.GridEX.GridEX();
             this.panel1 = new System.Windows.Forms.Panel();
             this.radGroupBox3 = new Telerik.WinControls.UI.RadGroupBox();
@@ -212,7 +212,7 @@ namespace ZenriRia.DistributionSystem.Sales
             // 
             this.startdate.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Right)));
             this.startdate.BackColor = System.Drawing.Color.White;
-            this.startdate.CalendarType = ZenriRia.DistributionSystem.Sales.CalendarType.Grid;
+            this.startdate.CalendarType = ZenriRia.CalendarType.Grid;
             this.startdate.CurrentDateTime = new System.DateTime(2015, 5, 27, 15, 52, 33, 543);
             this.startdate.GregorianDate = new System.DateTime(((long)(0)));
             this.startdate.IntDate = 13940306;
@@ -233,7 +233,7 @@ namespace ZenriRia.DistributionSystem.Sales
             // 
             this.enddate.Anchor = ((System.Windows.Forms.AnchorStyles)((System.Windows.Forms.AnchorStyles.Top | System.Windows.Forms.AnchorStyles.Right)));
             this.enddate.BackColor = System.Drawing.Color.White;
-            this.enddate.CalendarType = ZenriRia.DistributionSystem.Sales.CalendarType.Grid;
+            this.enddate.CalendarType = ZenriRia.CalendarType.Grid;
             this.enddate.CurrentDateTime = new System.DateTime(2015, 5, 27, 15, 52, 38, 99);
             this.enddate.GregorianDate = new System.DateTime(((long)(0)));
             this.enddate.IntDate = 13940306;

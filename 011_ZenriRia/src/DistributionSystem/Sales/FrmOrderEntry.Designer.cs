@@ -45,9 +45,9 @@ namespace ZenriRia.DistributionSystem.Sales
             this.RadPageOrderBatches = new Telerik.WinControls.UI.RadPageViewPage();
             this.gridStockBatches = new Janus.Windows.GridEX.GridEX();
             this.radPageViewPage2 = new Telerik.WinControls.UI.RadPageViewPage();
-            this.ucCustomer = new ZenriRia.DistributionSystem.Sales.UCSelector();
-            this.ucVisitor = new ZenriRia.DistributionSystem.Sales.UCSelector();
-            this.ucDS = new ZenriRia.DistributionSystem.Sales.UCSelector();
+            this.ucCustomer = new ZenriRia.UCSelector();
+            this.ucVisitor = new ZenriRia.UCSelector();
+            this.ucDS = new ZenriRia.UCSelector();
             this.gridProd = new Janus.Windows.GridEX.GridEX();
             this.radGroupBox2 = new Telerik.WinControls.UI.RadGroupBox();
             this.gridBasket = new Janus.Windows.GridEX.GridEX();
@@ -241,54 +241,30 @@ namespace ZenriRia.DistributionSystem.Sales
             // 
             // ucCustomer
             // 
-            this.ucCustomer.CBVisible = true;
-            this.ucCustomer.CBW = 150D;
-            this.ucCustomer.CheckVisible = false;
-            this.ucCustomer.CtrlPanDocStyle = Telerik.WinControls.UI.Docking.DockWindowStyle.Document;
             this.ucCustomer.ID = "";
-            this.ucCustomer.IDW = "40";
             this.ucCustomer.Location = new System.Drawing.Point(2, 23);
             this.ucCustomer.Name = "ucCustomer";
             this.ucCustomer.StrWhere = "";
-            this.ucCustomer.TBVisible = true;
-            this.ucCustomer.TBW = 80D;
-            this.ucCustomer.TextAlignID = System.Windows.Forms.HorizontalAlignment.Left;
-            this.ucCustomer.UC_id = ZenriRia.DistributionSystem.Sales.Utility.enPanel.Customer;
+            this.ucCustomer.TableName = ZenriRia.UCSelector.TableMainName.Customer;
             this.ucCustomer.Value = "";
             this.ucCustomer.IDChange += new System.EventHandler(this.ucCustomer_IDChange);
             // 
             // ucVisitor
             // 
-            this.ucVisitor.CBVisible = true;
-            this.ucVisitor.CBW = 150D;
-            this.ucVisitor.CheckVisible = false;
-            this.ucVisitor.CtrlPanDocStyle = Telerik.WinControls.UI.Docking.DockWindowStyle.Document;
             this.ucVisitor.ID = "";
-            this.ucVisitor.IDW = "40";
             this.ucVisitor.Location = new System.Drawing.Point(528, 23);
             this.ucVisitor.Name = "ucVisitor";
             this.ucVisitor.StrWhere = "";
-            this.ucVisitor.TBVisible = true;
-            this.ucVisitor.TBW = 80D;
-            this.ucVisitor.TextAlignID = System.Windows.Forms.HorizontalAlignment.Left;
-            this.ucVisitor.UC_id = ZenriRia.DistributionSystem.Sales.Utility.enPanel.Visitor;
+            this.ucVisitor.TableName = ZenriRia.UCSelector.TableMainName.Visitor;
             this.ucVisitor.Value = "";
             // 
             // ucDS
             // 
-            this.ucDS.CBVisible = true;
-            this.ucDS.CBW = 150D;
-            this.ucDS.CheckVisible = false;
-            this.ucDS.CtrlPanDocStyle = Telerik.WinControls.UI.Docking.DockWindowStyle.Document;
             this.ucDS.ID = "";
-            this.ucDS.IDW = "40";
             this.ucDS.Location = new System.Drawing.Point(906, 23);
             this.ucDS.Name = "ucDS";
             this.ucDS.StrWhere = "";
-            this.ucDS.TBVisible = true;
-            this.ucDS.TBW = 80D;
-            this.ucDS.TextAlignID = System.Windows.Forms.HorizontalAlignment.Left;
-            this.ucDS.UC_id = ZenriRia.DistributionSystem.Sales.Utility.enPanel.DistributionCentres;
+            this.ucDS.TableName = ZenriRia.UCSelector.TableMainName.Distribution;
             this.ucDS.Value = "";
             this.ucDS.IDChange += new System.EventHandler(this.ucDS_IDChange);
             // 

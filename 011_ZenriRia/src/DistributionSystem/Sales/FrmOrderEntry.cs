@@ -5,7 +5,7 @@ using System.Data;
 using System.Drawing;
 using System.Windows.Forms;
 using Janus.Data;
-using JMPUB.Pub1;
+using static JMPUB.Pub1;
 using Telerik.WinControls.UI.Docking;
 using System.Data.SqlClient;
 using Janus.Windows.GridEX;

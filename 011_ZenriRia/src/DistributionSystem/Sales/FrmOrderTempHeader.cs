@@ -60,9 +60,9 @@ namespace ZenriRia.DistributionSystem.Sales
                 int usercode = int.Parse(Pub1.MyUserCode);
                 // New and edit both need write permission on entry 524 of system 1, while delete
                 // needs delete permission.
-                radMenuItem2.Enabled = BaseForm.MainPage.GetPermision(usercode, 1, 524).IsWrite;
-                radMenuItem3.Enabled = BaseForm.MainPage.GetPermision(usercode, 1, 524).IsWrite;
-                radMenuItem4.Enabled = BaseForm.MainPage.GetPermision(usercode, 1, 524).IsDel;
+                radMenuItem2.Enabled = MainPage.GetPermision(usercode, 1, 524).IsWrite;
+                radMenuItem3.Enabled = MainPage.GetPermision(usercode, 1, 524).IsWrite;
+                radMenuItem4.Enabled = MainPage.GetPermision(usercode, 1, 524).IsDel;
 
             }
         }

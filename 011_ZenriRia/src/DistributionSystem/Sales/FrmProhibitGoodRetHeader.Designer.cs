@@ -38,14 +38,14 @@ namespace ZenriRia.DistributionSystem.Sales
             this.radMenuItem4 = new Telerik.WinControls.UI.RadMenuItem();
             this.radMenuItem6 = new Telerik.WinControls.UI.RadMenuItem();
             this.radMenuItem9 = new Telerik.WinControls.UI.RadMenuItem();
-            this.ucCustomer = new ZenriRia.DistributionSystem.Sales.UCSelector();
-            this.ucDS = new ZenriRia.DistributionSystem.Sales.UCSelector();
+            this.ucCustomer = new ZenriRia.UCSelector();
+            this.ucDS = new ZenriRia.UCSelector();
             this.label4 = new System.Windows.Forms.Label();
             this.label5 = new System.Windows.Forms.Label();
             this.label1 = new System.Windows.Forms.Label();
             this.label2 = new System.Windows.Forms.Label();
-            this.startdate = new ZenriRia.IDMCalendar();
-            this.enddate = new ZenriRia.IDMCalendar();
+            this.startdate = new IDMCalendar();
+            this.enddate = new IDMCalendar();
             this.gridProd = new Janus.Windows.GridEX.GridEX();
             this.contextMenuStrip2 = new System.Windows.Forms.ContextMenuStrip(this.components);
             this.enuEbtaleHame = new System.Windows.Forms.ToolStripMenuItem();
@@ -171,7 +171,7 @@ namespace ZenriRia.DistributionSystem.Sales
             this.ucCustomer.Size = new System.Drawing.Size(278, 22);
             this.ucCustomer.StrWhere = "";
             this.ucCustomer.TabIndex = 32;
-            this.ucCustomer.TableName = ZenriRia.DistributionSystem.Sales.UCSelector.TableMainName.Customer;
+            this.ucCustomer.TableName = ZenriRia.UCSelector.TableMainName.Customer;
             this.ucCustomer.txtIDReadOnly = false;
             this.ucCustomer.Value = "";
             // 
@@ -190,7 +190,7 @@ namespace ZenriRia.DistributionSystem.Sales
             this.ucDS.Size = new System.Drawing.Size(278, 22);
             this.ucDS.StrWhere = "";
             this.ucDS.TabIndex = 31;
-            this.ucDS.TableName = ZenriRia.DistributionSystem.Sales.UCSelector.TableMainName.Distribution;
+            this.ucDS.TableName = ZenriRia.UCSelector.TableMainName.Distribution;
             this.ucDS.txtIDReadOnly = false;
             this.ucDS.Value = "";
             // 

@@ -41,7 +41,7 @@ namespace ZenriRia.DistributionSystem.Sales
             // the repeats the basket join yields, so each condition is listed once. Only
             // promotions with status 1 and conditions whose constatus is null or 0 are shown, and
             // only when the current date falls between StartDate and EndDate.
-            gridCondition.DataSource = Proc.Utility.DataAdapter(
+            gridCondition.DataSource = Utility.DataAdapter(
                 @"
 DECLARE @CurDate VARCHAR(10)=(SELECT    dbo.SDate(GETDATE()));
 SELECT  distinct ph.PromotionID, c.ConditionID, LevelID, ConditionType,
@@ -59,7 +59,7 @@ where (b.goodcode=  '" + (GoodCode ?? "").Replace("'", "''") + @"' ) and ph.Prom
         /// </summary>
         private void LoadBasket(String ConditionID)
         {
-            gridBasket.DataSource = Proc.Utility.DataAdapter(
+            gridBasket.DataSource = Utility.DataAdapter(
                 @"SELECT     N'حذف' Deleted,    b.ConditionID, b.RegID, b.GoodCode, b.Amount, p.GoodName, p.CatCode
 FROM            S_PromotionConditionBasket AS b INNER JOIN
                          Good AS p ON b.GoodCode = p.GoodCode
@@ -72,7 +72,7 @@ WHERE        (p.CatCode = 11) AND (b.ConditionID = " + ConditionID + ")");
         /// </summary>
         private void LoadPrize(String ConditionID)
         {
-            gridPrize.DataSource = Proc.Utility.DataAdapter(
+            gridPrize.DataSource = Utility.DataAdapter(
                 @"SELECT   N'حذف' Deleted,     h.ConditionID, h.PrizeID, h.PrizeType,
             d.GoodCode, d.PrizeAmount, d.PrizeAmountSupplier,
  

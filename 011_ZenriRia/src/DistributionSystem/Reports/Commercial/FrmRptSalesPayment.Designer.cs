@@ -55,10 +55,10 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
             this.txtTakhir = new System.Windows.Forms.TextBox();
             this.label3 = new System.Windows.Forms.Label();
             this.radButton1 = new Telerik.WinControls.UI.RadButton();
-            this.ucVisitor = new ZenriRia.DistributionSystem.Reports.Commercial.UCSelector();
+            this.ucVisitor = new ZenriRia.UCSelector();
             this.label7 = new System.Windows.Forms.Label();
-            this.ucCustomer = new ZenriRia.DistributionSystem.Reports.Commercial.UCSelector();
-            this.ucDS = new ZenriRia.DistributionSystem.Reports.Commercial.UCSelector();
+            this.ucCustomer = new ZenriRia.UCSelector();
+            this.ucDS = new ZenriRia.UCSelector();
             this.label5 = new System.Windows.Forms.Label();
             this.label6 = new System.Windows.Forms.Label();
             this.radButton7 = new Telerik.WinControls.UI.RadButton();
@@ -323,7 +323,7 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
             this.ucVisitor.Size = new System.Drawing.Size(309, 22);
             this.ucVisitor.StrWhere = "";
             this.ucVisitor.TabIndex = 41;
-            this.ucVisitor.TableName = ZenriRia.DistributionSystem.Reports.Commercial.UCSelector.TableMainName.Visitor;
+            this.ucVisitor.TableName = ZenriRia.UCSelector.TableMainName.Visitor;
             this.ucVisitor.txtIDReadOnly = false;
             this.ucVisitor.Value = "";
             // 
@@ -350,7 +350,7 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
             this.ucCustomer.Size = new System.Drawing.Size(309, 22);
             this.ucCustomer.StrWhere = "";
             this.ucCustomer.TabIndex = 39;
-            this.ucCustomer.TableName = ZenriRia.DistributionSystem.Reports.Commercial.UCSelector.TableMainName.Customer;
+            this.ucCustomer.TableName = ZenriRia.UCSelector.TableMainName.Customer;
             this.ucCustomer.txtIDReadOnly = false;
             this.ucCustomer.Value = "";
             // 
@@ -367,7 +367,7 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
             this.ucDS.Size = new System.Drawing.Size(309, 22);
             this.ucDS.StrWhere = "";
             this.ucDS.TabIndex = 38;
-            this.ucDS.TableName = ZenriRia.DistributionSystem.Reports.Commercial.UCSelector.TableMainName.Distribution;
+            this.ucDS.TableName = ZenriRia.UCSelector.TableMainName.Distribution;
             this.ucDS.txtIDReadOnly = false;
             this.ucDS.Value = "";
             // 

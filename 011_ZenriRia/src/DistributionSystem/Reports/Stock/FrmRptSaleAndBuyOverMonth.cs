@@ -253,8 +253,8 @@ rdclasscode in ( 1,2)
 			this.radButton1 = new Telerik.WinControls.UI.RadButton();
 			this.radButton7 = new Telerik.WinControls.UI.RadButton();
 			this.btnOk = new Telerik.WinControls.UI.RadButton();
-			this.ucSupplier = new ZenriRia.DistributionSystem.Reports.Stock.UCSelector();
-			this.ucProd = new ZenriRia.DistributionSystem.Reports.Stock.UCSelector();
+			this.ucSupplier = new ZenriRia.UCSelector();
+			this.ucProd = new ZenriRia.UCSelector();
 			this.label3 = new System.Windows.Forms.Label();
 			this.label4 = new System.Windows.Forms.Label();
 			this.gridProd = new Janus.Windows.GridEX.GridEX();
@@ -345,7 +345,7 @@ rdclasscode in ( 1,2)
 			this.ucSupplier.Size = new System.Drawing.Size(278, 22);
 			this.ucSupplier.StrWhere = "";
 			this.ucSupplier.TabIndex = 39;
-			this.ucSupplier.TableName = ZenriRia.DistributionSystem.Reports.Stock.UCSelector.TableMainName.Supplier;
+			this.ucSupplier.TableName = ZenriRia.UCSelector.TableMainName.Supplier;
 			this.ucSupplier.Value = "";
 			// 
 			// ucProd
@@ -358,7 +358,7 @@ rdclasscode in ( 1,2)
 			this.ucProd.Size = new System.Drawing.Size(278, 22);
 			this.ucProd.StrWhere = "";
 			this.ucProd.TabIndex = 38;
-			this.ucProd.TableName = ZenriRia.DistributionSystem.Reports.Stock.UCSelector.TableMainName.Product;
+			this.ucProd.TableName = ZenriRia.UCSelector.TableMainName.Product;
 			this.ucProd.Value = "";
 			// 
 			// label3

@@ -49,7 +49,7 @@ namespace ZenriRia.DistributionSystem.Reports.Stock
             // The fiscal year is the first four characters of today's date string. The sign factor
             // -2*RDType+3 turns RDType 1 into +Amount and RDType 2 into -Amount. For example,
             // receiving 5 and then issuing 3 gives Stock values of 5 and -3.
-            DataTable dt = Class.Utility.DataAdapter(@"declare   @TDate int = 16225  
+            DataTable dt = Utility.DataAdapter(@"declare   @TDate int = 16225  
 	DECLARE @BaseDate VARCHAR(10)=(SELECT dbo.SDate(GETDATE()));
 	set @TDate=(select dbo.Dton(@BaseDate))
 	DECLARE @FinancYear CHAR(5)=SUBSTRING(@BaseDate,1,4);
@@ -83,7 +83,7 @@ WHERE H.FinancYear = @FinancYear
         /// </summary>
         void LoadDetailDay()
         {
-            DataTable dt = Class.Utility.DataAdapter(@"declare   @TDate int = 16225  
+            DataTable dt = Utility.DataAdapter(@"declare   @TDate int = 16225  
 	DECLARE @BaseDate VARCHAR(10)=(SELECT dbo.SDate(GETDATE()));
 	set @TDate=(select dbo.Dton(@BaseDate))
 	DECLARE @FinancYear CHAR(5)=SUBSTRING(@BaseDate,1,4);
