@@ -54,22 +54,31 @@ namespace DevExpress.XtraGrid
                 View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e));
                 if (wasCurrent && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
             };
-            Table.Click += (s, e) => View?.RaiseClick();
-            Table.DoubleClick += (s, e) => View?.RaiseDoubleClick();
-            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
+            Table.Click += (s, e) => OnClick(e);
+            Table.DoubleClick += (s, e) => OnDoubleClick(e);
+            Table.MouseClick += (s, e) => { View?.RaiseClick(Outer(e)); OnMouseClick(Outer(e)); };
+            Table.MouseDoubleClick += (s, e) => { View?.RaiseDoubleClick(Outer(e)); OnMouseDoubleClick(Outer(e)); };
+            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
             Footer.DefaultCellStyle.SelectionBackColor = Footer.DefaultCellStyle.BackColor = SystemColors.Control;
             Footer.DefaultCellStyle.SelectionForeColor = SystemColors.ControlText;
-            Table.KeyUp += (s, e) => View?.RaiseKeyUp(e);
-            Table.KeyPress += (s, e) => View?.RaiseKeyPress(e);
-            Table.MouseDown += (s, e) => View?.RaiseMouse(0, Outer(e));
-            Table.MouseUp += (s, e) => View?.RaiseMouse(1, Outer(e));
+            Table.KeyUp += (s, e) => { View?.RaiseKeyUp(e); if (!e.Handled) OnKeyUp(e); };
+            Table.KeyPress += (s, e) => { View?.RaiseKeyPress(e); if (!e.Handled) OnKeyPress(e); };
+            Table.MouseDown += (s, e) => { View?.RaiseMouse(0, Outer(e)); OnMouseDown(Outer(e)); };
+            Table.MouseUp += (s, e) => { View?.RaiseMouse(1, Outer(e)); OnMouseUp(Outer(e)); };
             Table.MouseMove += (s, e) => View?.RaiseMouse(2, Outer(e));
             Table.MouseWheel += (s, e) => View?.RaiseMouse(3, Outer(e));
             Table.Enter += (s, e) => View?.RaiseFocus(true);
             Table.Leave += (s, e) => View?.RaiseFocus(false);
         }
         ColumnView View => mainView as ColumnView;
-        MouseEventArgs Outer(MouseEventArgs e) { var p = PointToClient(Table.PointToScreen(e.Location)); return new MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta); }
+        // the views' mouse events carry the editors library's DXMouseEventArgs when it has one
+        static readonly Type dxMouse = Type.GetType("DevExpress.Utils.DXMouseEventArgs, DevExpress");
+        MouseEventArgs Outer(MouseEventArgs e)
+        {
+            var p = PointToClient(Table.PointToScreen(e.Location));
+            try { if (dxMouse != null) return (MouseEventArgs)Activator.CreateInstance(dxMouse, e.Button, e.Clicks, p.X, p.Y, e.Delta); } catch (MissingMethodException) { }
+            return new MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta);
+        }
 
         [DefaultValue(null)] public object DataSource { get => dataSource; set { dataSource = value; (mainView as ColumnView)?.DataChanged(true); } }
         public string DataMember { get => dataMember; set { dataMember = value ?? ""; (mainView as ColumnView)?.DataChanged(true); } }
@@ -86,7 +95,6 @@ namespace DevExpress.XtraGrid
         public object MenuManager { get; set; }
         public bool ShowOnlyPredefinedDetails { get; set; }
         public bool IsPrintingAvailable => true;
-        public new ControlCollection Controls => base.Controls;
 
         protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); View?.EnsureRows(); }
         internal void UpdateNavigator(int pos, int count)

@@ -43,8 +43,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public event KeyPressEventHandler KeyPress;
         public event MouseEventHandler MouseDown, MouseUp, MouseMove, MouseWheel;
         public event PrintInitializeEventHandler PrintInitialize;
-        internal void RaiseClick() => Click?.Invoke(this, EventArgs.Empty);
-        internal void RaiseDoubleClick() => DoubleClick?.Invoke(this, EventArgs.Empty);
+        internal void RaiseClick(MouseEventArgs e) => Click?.Invoke(this, e);
+        internal void RaiseDoubleClick(MouseEventArgs e) => DoubleClick?.Invoke(this, e);
         internal void RaiseKeyDown(KeyEventArgs e) => KeyDown?.Invoke(this, e);
         internal void RaiseKeyUp(KeyEventArgs e) => KeyUp?.Invoke(this, e);
         internal void RaiseKeyPress(KeyPressEventArgs e) => KeyPress?.Invoke(this, e);
