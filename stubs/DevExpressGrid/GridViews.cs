@@ -82,7 +82,7 @@ namespace DevExpress.XtraGrid.Columns
         public void BestFit() { }
         public void ClearFilter() => FilterInfo = null;
         public int GetBestWidth() => Width;
-        void Changed() => View?.LayoutChanged();
+        void Changed() => View?.ColumnsChanged();
         public override string ToString() => GetCaption();
     }
     public class ColumnImageOptions { public StringAlignment Alignment { get; set; } public Size SvgImageSize { get; set; } public Image Image { get; set; } public int ImageIndex { get; set; } = -1; }
@@ -111,14 +111,14 @@ namespace DevExpress.XtraGrid.Columns
         public GridColumn this[string field] => ColumnByFieldName(field) ?? ColumnByName(field);
         public GridColumn ColumnByFieldName(string f) => this.FirstOrDefault(c => string.Equals(c.FieldName, f, StringComparison.OrdinalIgnoreCase));
         public GridColumn ColumnByName(string n) => this.FirstOrDefault(c => string.Equals(c.Name, n, StringComparison.OrdinalIgnoreCase));
-        public new void Add(GridColumn c) { c.View = view; base.Add(c); view.LayoutChanged(); }
+        public new void Add(GridColumn c) { c.View = view; base.Add(c); view.ColumnsChanged(); }
         public GridColumn Add() { var c = view.NewColumn(); Add(c); return c; }
-        public void AddRange(GridColumn[] cols) { foreach (var c in cols) { c.View = view; base.Add(c); } view.LayoutChanged(); }
+        public void AddRange(GridColumn[] cols) { foreach (var c in cols) { c.View = view; base.Add(c); } view.ColumnsChanged(); }
         public GridColumn AddField(string field) { var c = view.NewColumn(); c.FieldName = field; c.Name = "col" + field; Add(c); return c; }
         public GridColumn AddVisible(string field) { var c = AddField(field); c.Visible = true; return c; }
         public GridColumn AddVisible(string field, string caption) { var c = AddVisible(field); c.Caption = caption; return c; }
-        public new void Remove(GridColumn c) { base.Remove(c); view.LayoutChanged(); }
-        public new void Clear() { base.Clear(); view.LayoutChanged(); }
+        public new void Remove(GridColumn c) { base.Remove(c); view.ColumnsChanged(); }
+        public new void Clear() { base.Clear(); view.ColumnsChanged(); }
     }
 
     public class GridColumnSortInfo
@@ -373,9 +373,9 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         readonly BandedGridView view; readonly GridBand parent;
         internal GridBandCollection(BandedGridView v, GridBand p) { view = v; parent = p; }
-        public new void Add(GridBand b) { b.ParentBand = parent; base.Add(b); view?.LayoutChanged(); }
+        public new void Add(GridBand b) { b.ParentBand = parent; base.Add(b); view?.ColumnsChanged(); }
         public GridBand AddBand(string caption) { var b = new GridBand { Caption = caption }; Add(b); return b; }
-        public void AddRange(GridBand[] bands) { foreach (var b in bands) { b.ParentBand = parent; base.Add(b); } view?.LayoutChanged(); }
+        public void AddRange(GridBand[] bands) { foreach (var b in bands) { b.ParentBand = parent; base.Add(b); } view?.ColumnsChanged(); }
         public GridBand this[string name] => this.FirstOrDefault(b => b.Name == name || b.Caption == name);
         public int VisibleBandCount => this.Count(b => b.Visible);
     }

@@ -176,10 +176,17 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (busy) return;
             if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) props = null;
-            dirty = true;
+            dirty = true; Schedule();
+        }
+        // column changes and outside data changes show once the current work is done
+        internal void ColumnsChanged() { columnsSig = null; dirty = true; Schedule(); }
+        void Schedule()
+        {
             var g = GridControl;
             if (g != null && g.IsHandleCreated && !scheduled && updating == 0) { scheduled = true; g.BeginInvoke((Action)(() => { scheduled = false; EnsureRows(); })); }
         }
+        public override void BeginInit() => updating++;
+        public override void EndInit() { updating = Math.Max(0, updating - 1); RefreshData(); }
         IList ResolveList()
         {
             var ds = GridControl?.DataSource; if (ds == null) return null;
