@@ -651,7 +651,7 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 if (t.IsCurrentCellInEditMode) t.CancelEdit();
                 var vis = VisibleColumnsInOrder();
-                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + c.Width + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name));
+                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name));
                 if (sig != columnsSig)
                 {
                     columnsSig = sig; shownCols = vis;
@@ -660,11 +660,12 @@ namespace DevExpress.XtraGrid.Views.Base
                     {
                         DataGridViewColumn dc = ColumnType(c) == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
                         dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c); dc.SortMode = DataGridViewColumnSortMode.Programmatic;
-                        if (c.Width > 0) dc.Width = c.Width;
+                        if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
                         t.Columns.Add(dc);
                     }
                 }
+                t.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
                 t.Rows.Clear();
                 if (t.Columns.Count > 0 && rows.Count > 0)
                 {
