@@ -173,12 +173,15 @@ namespace DevExpress.XtraGrid
     {
         public GridSummaryItem() { }
         public GridSummaryItem(SummaryItemType type, string field, string format) { SummaryType = type; FieldName = field; DisplayFormat = format; }
-        public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
-        public string FieldName { get; set; } = "";
+        SummaryItemType type = SummaryItemType.None; string field = "";
+        public SummaryItemType SummaryType { get => type; set { type = value; Owner?.View?.UpdateSummary(); } }
+        public string FieldName { get => field; set { field = value ?? ""; Owner?.View?.UpdateSummary(); } }
         public string DisplayFormat { get; set; } = "";
         public object Tag { get; set; }
         public SummaryMode Mode { get; set; }
-        public object SummaryValue { get; internal set; }
+        object summaryValue;
+        internal DevExpress.XtraGrid.Columns.GridColumn Owner;
+        public object SummaryValue { get { Owner?.View?.EnsureSummaries(); return summaryValue; } internal set => summaryValue = value; }
         public string ShowInGroupColumnFooterName { get; set; }
         public virtual string GetDisplayText(object value, bool _ = false)
         {
@@ -219,7 +222,7 @@ namespace DevExpress.XtraGrid
         public GridColumnSummaryItem(SummaryItemType type) { SummaryType = type; }
         public GridColumnSummaryItem(SummaryItemType type, string field, string format) : base(type, field, format) { }
         public GridColumnSummaryItem(SummaryItemType type, string field, string format, object tag) : base(type, field, format) { Tag = tag; }
-        public GridColumn Column { get; internal set; }
+        public GridColumn Column => Owner;
         public string SummaryText => GetDisplayText(SummaryValue);
     }
 

@@ -98,7 +98,7 @@ namespace DevExpress.XtraGrid.Columns
     public class GridColumnSummaryItemCollection : List<GridSummaryItem>
     {
         readonly GridColumn col; internal GridColumnSummaryItemCollection(GridColumn c) { col = c; }
-        public new void Add(GridSummaryItem i) { if (string.IsNullOrEmpty(i.FieldName)) i.FieldName = col.FieldName; base.Add(i); }
+        public new void Add(GridSummaryItem i) { if (string.IsNullOrEmpty(i.FieldName)) i.FieldName = col.FieldName; i.Owner = col; base.Add(i); }
         public GridColumnSummaryItem Add(SummaryItemType type) { var i = new GridColumnSummaryItem(type, col.FieldName, ""); Add(i); return i; }
         public GridColumnSummaryItem Add(SummaryItemType type, string field, string format) { var i = new GridColumnSummaryItem(type, field, format); Add(i); return i; }
         public void AddRange(GridSummaryItem[] items) { foreach (var i in items) Add(i); }

@@ -210,7 +210,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         void BuildRows()
         {
-            rows = new List<int>();
+            rows = new List<int>(); sumDirty = true;
             if (list == null) return;
             var newItem = newIndex >= 0 && newIndex < list.Count ? list[newIndex] : null;
             Func<int, bool> pass = BuildFilter();
@@ -387,7 +387,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 }
             }
             finally { busy = false; }
-            modifiedRow = h == GridControl.NewItemRowHandle ? FocusedRowHandle : h;
+            modifiedRow = h == GridControl.NewItemRowHandle ? FocusedRowHandle : h; sumDirty = true;
             CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(h, c, value));
             SyncRow(h);
         }
@@ -529,8 +529,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public override void RefreshData() { if (updating > 0) return; dirty = true; EnsureRows(); }
         public void RefreshRow(int h) => SyncRow(h);
         public override void LayoutChanged() { columnsSig = null; RefreshData(); base.LayoutChanged(); }
-        public void UpdateSummary() => SyncFooter();
-        public void UpdateTotalSummary() => SyncFooter();
+        public void UpdateSummary() { sumDirty = true; SyncFooter(); }
+        public void UpdateTotalSummary() => UpdateSummary();
         public void UpdateGroupSummary() { }
         public void ForceInitialize() => EnsureRows();
         public void SetDataSourceAsync(object ds) { if (GridControl != null) GridControl.DataSource = ds; }
@@ -701,16 +701,32 @@ namespace DevExpress.XtraGrid.Views.Base
             if (h == GridControl.NewItemRowHandle) h = focused;
             if (h < 0 || h >= t.Rows.Count || h >= rows.Count) return;
             showing = true; try { FillRow(t.Rows[h], h); } finally { showing = false; }
-            SyncFooter();
+            if (!footerScheduled && GridControl.IsHandleCreated) { footerScheduled = true; GridControl.BeginInvoke((Action)(() => { footerScheduled = false; SyncFooter(); })); }
+        }
+        // totals are computed when read after a change; plain ones first, so custom ones can use them
+        bool sumDirty = true, summing, footerScheduled;
+        internal void EnsureSummaries()
+        {
+            EnsureRows();
+            if (!sumDirty || summing) return;
+            summing = true;
+            try
+            {
+                var handles = Enumerable.Range(0, rows.Count).ToList();
+                var items = Columns.SelectMany(c => c.Summary).OrderBy(s => s.SummaryType == SummaryItemType.Custom ? 1 : 0).ToList();
+                foreach (var s in items) s.SummaryValue = s.Calculate(this, handles, true);
+                sumDirty = false;
+            }
+            finally { summing = false; }
         }
         internal void SyncFooter()
         {
-            var vis = VisibleColumnsInOrder(); var handles = Enumerable.Range(0, RowCount).ToList();
-            foreach (var c in Columns) foreach (var s in c.Summary) { s.SummaryValue = s.Calculate(this, handles, true); if (s is GridColumnSummaryItem cs) cs.Column = c; }
+            var vis = VisibleColumnsInOrder();
             var g = GridControl; var t = Shown;
             if (g == null || t == null) return;
             bool show = this is Views.Grid.GridView gv && gv.OptionsView.ShowFooter;
             g.Footer.Visible = show; if (!show) return;
+            EnsureSummaries();
             var f = g.Footer;
             if (f.Columns.Count != vis.Count) { f.Columns.Clear(); foreach (var c in vis) f.Columns.Add(c.FieldName, ""); }
             for (int k = 0; k < vis.Count && k < t.Columns.Count; k++) f.Columns[k].Width = t.Columns[k].Width;
