@@ -63,13 +63,24 @@ namespace C1.Win.C1FlexGrid
             set
             {
                 if (view != null) view.ListChanged -= View_ListChanged;
-                dataSource = value;
-                view = value as DataView ?? (value as DataTable)?.DefaultView ?? (value as BindingSource)?.List as DataView;
-                if (view == null && value is DataSet ds && ds.Tables.Count > 0) view = (string.IsNullOrEmpty(dataMember) ? ds.Tables[0] : ds.Tables[dataMember]).DefaultView;
-                if (view == null && value is BindingSource bs && bs.DataSource is DataTable bt) view = bt.DefaultView;
-                if (view != null) view.ListChanged += View_ListChanged;
+                if (dataSource is BindingSource ob) ob.ListChanged -= Source_ListChanged;
+                dataSource = value; view = null;
+                if (value is BindingSource bs) bs.ListChanged += Source_ListChanged;
+                Hook();
                 Rebind(true);
             }
+        }
+        void Hook()
+        {
+            var value = dataSource;
+            view = value as DataView ?? (value as DataTable)?.DefaultView ?? (value as BindingSource)?.List as DataView;
+            if (view == null && value is DataSet ds && ds.Tables.Count > 0) view = (string.IsNullOrEmpty(dataMember) ? ds.Tables[0] : ds.Tables[dataMember]).DefaultView;
+            if (view != null && !(value is BindingSource)) view.ListChanged += View_ListChanged;
+        }
+        void Source_ListChanged(object sender, ListChangedEventArgs e)
+        {
+            var old = view; Hook();
+            if (old != view) { if (!binding) Rebind(true); } else View_ListChanged(sender, e);
         }
         public string DataMember { get => dataMember; set { dataMember = value; if (dataSource is DataSet) DataSource = dataSource; } }
         public bool AutoGenerateColumns { get; set; } = true;
