@@ -21,7 +21,7 @@ namespace C1.Win.C1FlexGrid
         int row = -1, col = -1, rowSel = -1, colSel = -1;
         readonly VScrollBar vsb = new VScrollBar { Visible = false };
         readonly HScrollBar hsb = new HScrollBar { Visible = false };
-        Control editor; int editRow = -1, editCol = -1; bool redraw = true, dirty = true, binding;
+        Control editor; bool ownEditor; int editRow = -1, editCol = -1; bool redraw = true, dirty = true, binding;
         readonly List<int> vRows = new List<int>(), vCols = new List<int>();
         readonly List<int[]> lRows = new List<int[]>(), lCols = new List<int[]>();
         string search = ""; DateTime searchTime;
@@ -660,7 +660,7 @@ namespace C1.Win.C1FlexGrid
             if (r != row || c != col) Select(r, c);
             var be = new RowColEventArgs(r, c); BeforeEdit?.Invoke(this, be); if (be.Cancel) return false;
             var list = ComboListOf(r, c);
-            Control ed = GetCellStyle(r, c)?.Editor ?? cols[c].Editor;
+            Control ed = GetCellStyle(r, c)?.Editor ?? cols[c].Editor; ownEditor = ed == null;
             if (ed == null && !string.IsNullOrEmpty(list) && list != "...")
             {
                 var cb = new ComboBox { DropDownStyle = list.StartsWith("|") ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList };
@@ -677,7 +677,7 @@ namespace C1.Win.C1FlexGrid
             ShowCell(r, c);
             var rc = GetCellRect(r, c); ed.Bounds = new Rectangle(rc.X + 1, rc.Y + 2, rc.Width - 2, rc.Height - 3);
             ed.KeyDown += Editor_KeyDown; ed.KeyPress += Editor_KeyPress; ed.KeyUp += Editor_KeyUp; ed.TextChanged += Editor_TextChanged; ed.Leave += Editor_Leave;
-            Controls.Add(ed); ed.Visible = true; ed.BringToFront();
+            if (ed.Parent != this) Controls.Add(ed); ed.Visible = true; ed.BringToFront();
             StartEdit?.Invoke(this, new RowColEventArgs(r, c));
             SetupEditor?.Invoke(this, new RowColEventArgs(r, c));
             if (editor == null) return false;
@@ -705,7 +705,7 @@ namespace C1.Win.C1FlexGrid
         }
         void Editor_KeyUp(object sender, KeyEventArgs e) { if (editor == null) return; var ke = new KeyEditEventArgs(editRow, editCol, e.KeyData); KeyUpEdit?.Invoke(this, ke); e.Handled = ke.Handled; }
         void Editor_TextChanged(object sender, EventArgs e) => ChangeEdit?.Invoke(this, EventArgs.Empty);
-        void Editor_Leave(object sender, EventArgs e) { if (editor != null && !finishing) FinishEditing(false); }
+        void Editor_Leave(object sender, EventArgs e) { if (editor != null && !finishing && !FinishEditing(false)) FinishEditing(true); }
         bool finishing;
         public bool FinishEditing() => FinishEditing(false);
         public bool FinishEditing(bool cancel)
@@ -724,8 +724,8 @@ namespace C1.Win.C1FlexGrid
                 }
                 editor = null; editRow = editCol = -1;
                 ed.KeyDown -= Editor_KeyDown; ed.KeyPress -= Editor_KeyPress; ed.KeyUp -= Editor_KeyUp; ed.TextChanged -= Editor_TextChanged; ed.Leave -= Editor_Leave;
-                bool had = ed.Focused; Controls.Remove(ed); if (had) Focus();
-                if (!(ed is TextBox && (cols[c].Editor == null))) { } else ed.Dispose();
+                bool had = ed.ContainsFocus; ed.Visible = false; if (had) Focus();
+                if (ownEditor) { Controls.Remove(ed); ed.Dispose(); }
                 LeaveEdit?.Invoke(this, new RowColEventArgs(r, c));
                 if (!cancel) AfterEdit?.Invoke(this, new RowColEventArgs(r, c));
                 Invalidate();
