@@ -77,11 +77,22 @@ Public Module Pub1
     Public ErrDataFNames As String = ""
 
     Public ArrayMonth() As String = {"", "فروردين", "ارديبهشت", "خرداد", "تير", "مرداد", "شهريور", "مهر", "آبان", "آذر", "دي", "بهمن", "اسفند"}
-    ' Labels by CallTypeEnum: 1 goods, 2 assets (kept by place), 3 services.
-    Public InvLabel As New List(Of String) From {"انبار", "انبار", "محل", "واحد"}
-    Public GoodLabel As New List(Of String) From {"كالا", "كالا", "اموال", "خدمت"}
-    Public GoodCodeLabel As New List(Of String) From {"كد كالا", "كد كالا", "كد اموال", "كد خدمت"}
-    Public GoodNameLabel As New List(Of String) From {"نام كالا", "نام كالا", "نام اموال", "شرح خدمت"}
+    ' Labels by CallTypeEnum: 2 assets (kept by place), 3 services, any other goods.
+    Public Class CallLabels
+        Private ReadOnly Texts() As String
+        Public Sub New(ByVal Goods As String, ByVal Assets As String, ByVal Services As String)
+            Texts = {Goods, Goods, Assets, Services}
+        End Sub
+        Default Public ReadOnly Property Item(ByVal CallType As Integer) As String
+            Get
+                Return Texts(If(CallType >= 0 And CallType <= 3, CallType, 1))
+            End Get
+        End Property
+    End Class
+    Public InvLabel As New CallLabels("انبار", "محل", "واحد")
+    Public GoodLabel As New CallLabels("كالا", "اموال", "خدمت")
+    Public GoodCodeLabel As New CallLabels("كد كالا", "كد اموال", "كد خدمت")
+    Public GoodNameLabel As New CallLabels("نام كالا", "نام اموال", "شرح خدمت")
 
     ' The error stack of SQLLib.PushErr/PopErr.
     Public Structure ErrItem
