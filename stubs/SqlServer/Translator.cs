@@ -134,7 +134,7 @@ class Translator
 
     static readonly HashSet<string> Keywords = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","FROM","WHERE","AND","OR","NOT","ON","AS","JOIN","INNER","LEFT","RIGHT","FULL","OUTER","CROSS","WHEN","THEN","ELSE","END","CASE",
-        "IN","IS","LIKE","BETWEEN","ORDER","GROUP","BY","HAVING","SET","VALUES","INTO","UNION","ALL","DISTINCT","ASC","DESC","LIMIT","INSERT","UPDATE",
+        "IN","IS","LIKE","BETWEEN","ORDER","GROUP","BY","HAVING","SET","VALUES","INTO","UNION","ALL","DISTINCT","ASC","DESC","INSERT","UPDATE",
         "DELETE","EXISTS","TOP","WITH","OVER","PARTITION","ESCAPE","EXCEPT","INTERSECT","RETURN","DEFAULT","PRIMARY","KEY","REFERENCES","CHECK","UNIQUE",
         "CONSTRAINT","FOREIGN","CREATE","TABLE","VIEW","INDEX","DROP","ALTER","ADD","COLUMN","ROWS","RANGE","UNBOUNDED","PRECEDING","FOLLOWING","CURRENT","ROW","COLLATE","OFFSET","FETCH","NEXT","ONLY","PERCENT","TIES" };
     static readonly HashSet<string> Hints = new(StringComparer.OrdinalIgnoreCase) { "NOLOCK", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "READPAST", "TABLOCK", "TABLOCKX", "READUNCOMMITTED", "READCOMMITTED", "XLOCK", "PAGLOCK", "NOWAIT", "SERIALIZABLE", "REPEATABLEREAD", "INDEX", "NOEXPAND", "FORCESEEK" };
@@ -317,7 +317,8 @@ class Translator
     }
 
     public static string Quote(string s) => "\"" + s.Replace("\"", "\"\"") + "\"";
-    static string Ident(string v) => v.Contains('#') || v.Contains('$') ? Quote(v) : v;
+    static readonly HashSet<string> SqliteReserved = new(StringComparer.OrdinalIgnoreCase) { "LIMIT", "NOTNULL", "ISNULL", "AUTOINCREMENT", "DEFERRABLE", "TO", "USING", "RETURNING", "NOTHING", "GLOB", "REGEXP", "MATCH" };
+    static string Ident(string v) => v.Contains('#') || v.Contains('$') || SqliteReserved.Contains(v) ? Quote(v) : v;
 
     string VarSql(string v)
     {
