@@ -68,6 +68,7 @@ class Engine
             Exec("PRAGMA journal_mode=WAL");
             Exec("PRAGMA foreign_keys=ON");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
+            Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
@@ -113,7 +114,7 @@ class Engine
 
     void SysViews()
     {
-        const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
+        const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name NOT LIKE '!_!_%' ESCAPE '!' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
         const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, replace(lower(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, 1, instr(p.type, '(') - 1) ELSE p.type END), 'integer', 'int') AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
         Exec($"CREATE TEMP VIEW IF NOT EXISTS sysobjects AS {objs}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_objects\" AS SELECT * FROM sysobjects");
@@ -892,6 +893,12 @@ class Engine
             var q = tr.Query(t, j + 1, s.B);
             if (alter) Exec($"DROP VIEW IF EXISTS {Translator.Quote(name)}");
             Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
+            Scalar("DELETE FROM main.__viewtypes WHERE view = @v", ("@v", name));
+            if (!q.Star && q.Hints.Count > 0)
+            {
+                var cols = Run($"SELECT * FROM {Translator.Quote(name)} LIMIT 0", new Translated()).Names;
+                foreach (var (ix, ty) in q.Hints) if (ix < cols.Count) Scalar("INSERT INTO main.__viewtypes VALUES (@v, @c, @t)", ("@v", name), ("@c", cols[ix]), ("@t", ty));
+            }
             return;
         }
         var body = string.Join(" ", t.Skip(s.A).Take(s.B - s.A).Select(x => x.ToString()));
@@ -1106,6 +1113,17 @@ class Engine
         {
             rowCount = r.Rows.Count;
             if (!q.Star) foreach (var (i, ty) in q.Hints) if (i < r.Decls.Count && r.Decls[i] == null) r.Decls[i] = ty;
+            if (q.Sources.Count > 0 && r.Decls.Any(d => d == null))
+            {
+                var vt = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+                using (var c = cn.CreateCommand())
+                {
+                    c.CommandText = $"SELECT col, type FROM main.__viewtypes WHERE view IN ({string.Join(", ", q.Sources.Select((_, k) => "@s" + k))})";
+                    int k = 0; foreach (var src in q.Sources) c.Parameters.AddWithValue("@s" + k++, src);
+                    using var rd = c.ExecuteReader(); while (rd.Read()) vt[rd.GetString(0)] = rd.GetString(1);
+                }
+                for (int i = 0; i < r.Decls.Count; i++) if (r.Decls[i] == null && vt.TryGetValue(r.Names[i], out var ty)) r.Decls[i] = ty;
+            }
             if (!q.Star) foreach (var (i, ty) in q.Weak) if (i < r.Decls.Count && r.Decls[i] == null && r.Rows.All(x => x[i] == null)) r.Decls[i] = ty;
             o.Result(Conv.Columns(r.Names, r.Decls, r.Rows), r.Rows, !noCount);
         }

@@ -123,6 +123,7 @@ class Translated
     public string Into;
     public HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
     public Dictionary<int, string> Hints = new(), Weak = new();
+    public HashSet<string> Sources = new(StringComparer.OrdinalIgnoreCase);
     public bool Star;
 }
 
@@ -258,9 +259,13 @@ class Translator
             if (inList && t.K == K.Op) itemOps++;
             switch (t.K)
             {
-                case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
+                case K.Word:
+                    if (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("FROM") || ns[i - 1].T.Is("JOIN"))) cur.Sources.Add(t.V);
+                    pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
                 case K.QId: pieces.Add((Quote(t.V), 0)); break;
-                case K.Name: pieces.Add((NameSql(t), 0)); break;
+                case K.Name:
+                    if (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("FROM") || ns[i - 1].T.Is("JOIN"))) cur.Sources.Add(t.Last);
+                    pieces.Add((NameSql(t), 0)); break;
                 case K.Str:
                     bool asAlias = i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && ns[i - 1].T.Is("AS");
                     pieces.Add(("'" + t.V.Replace("'", "''") + "'" + (asAlias ? "" : " COLLATE TSQL"), 0)); break;
