@@ -1014,7 +1014,9 @@ class Engine
                 if (t[k].Is("INCLUDE") || t[k].Is("WITH") || (t[k].Is("ON") && parts.Contains(")"))) break;
                 parts.Add(t[k].K == K.QId ? Translator.Quote(t[k].V) : t[k].K == K.Name ? Translator.Quote(t[k].Last) : t[k].ToString());
             }
-            Exec(string.Join(" ", parts).Replace("CREATE", "CREATE").Replace("INDEX", "INDEX IF NOT EXISTS", StringComparison.OrdinalIgnoreCase));
+            int ix = parts.FindIndex(p => p.Equals("INDEX", StringComparison.OrdinalIgnoreCase));
+            if (ix > 0) parts.Insert(ix + 1, "IF NOT EXISTS");
+            Exec(string.Join(" ", parts));
             return;
         }
         if (first.Is("DROP"))

@@ -396,7 +396,6 @@ class TdsSession
             Dictionary<string, object> outs; int? status;
             try { outs = Eng.RunRpc(name, ps, o, out status); }
             catch (CancelledException) { w.Ms.SetLength(0); w.Done(0xFD, 0x20, 0); return; }
-            o.Flush();
             if (status != null) { w.U8(0x79); w.I32(status.Value); }
             for (int i = 0; i < ps.Count; i++)
             {
@@ -591,7 +590,6 @@ class Output
     }
     public void TranEvent(int type) { if (sess == null) return; if (type == 8) sess.BeganTran(w); else sess.EndedTran(w, type); }
     public void EnvDb(string db) => w.EnvChange(1, db, "");
-    public void Flush() { }
     public void Finish(bool proc) => w.Done(proc ? 0xFE : 0xFD, error ? 2 : 0, 0);
 }
 
