@@ -384,6 +384,7 @@ class Engine
 
     // ---- statements ----
     int tryDepth, errNo; bool xactAbort;
+    readonly HashSet<string> saves = new(StringComparer.OrdinalIgnoreCase);
     Flow RunStmts(List<Stmt> ss, Output o)
     {
         foreach (var s in ss)
@@ -438,8 +439,13 @@ class Engine
             case "raiserror": case "throw": Raise(s); return Flow.Normal;
             case "begintran": Begin(); o.TranEvent(8); return Flow.Normal;
             case "commit": if (tranCount > 0) { Commit(); if (tranCount == 0) o.TranEvent(9); } return Flow.Normal;
-            case "rollback": if (tranCount > 0) { Rollback(); o.TranEvent(10); } return Flow.Normal;
-            case "save": return Flow.Normal;
+            case "rollback":
+                if (s.B > s.A + 1 && saves.Contains(t[s.B - 1].V) && tranCount > 0) { Exec($"ROLLBACK TO {Translator.Quote(t[s.B - 1].V)}"); return Flow.Normal; }
+                if (tranCount > 0) { Rollback(); o.TranEvent(10); }
+                return Flow.Normal;
+            case "save":
+                if (tranCount == 0) throw new SqlError(628, "Cannot issue SAVE TRANSACTION when there is no active transaction.");
+                saves.Add(t[s.B - 1].V); Exec($"SAVEPOINT {Translator.Quote(t[s.B - 1].V)}"); return Flow.Normal;
             case "use": if (inSchema) return Flow.Normal; Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
@@ -1240,6 +1246,7 @@ class Engine
             return a[0] is long x && a[1] is long y ? (object)(x / y) : Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
         });
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
+        F("tsql_try_convert", a => { try { return Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1); } catch (SqlError) { return null; } catch (FormatException) { return null; } });
         F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
         F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
         F("tsql_getdate", a => Conv.DateStr(DateTime.Now), false);

@@ -404,17 +404,17 @@ class Translator
         switch (fn.ToLowerInvariant())
         {
             case "update": return $"tsql_updated('{TypeText(kids)}')";
-            case "cast":
+            case "cast": case "try_cast":
                 {
                     int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
                     if (at < 0) break;
                     cast = TypeText(kids.Skip(at + 1).ToList());
-                    return $"tsql_convert('{TypeText(kids.Skip(at + 1).ToList())}', {Emit(kids.Take(at).ToList(), false)})";
+                    return $"tsql_{(fn.Length > 4 ? "try_" : "")}convert('{cast}', {Emit(kids.Take(at).ToList(), false)})";
                 }
-            case "convert":
+            case "convert": case "try_convert":
                 if (args.Count < 2) break;
                 cast = TypeText(args[0]);
-                return $"tsql_convert('{TypeText(args[0])}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
+                return $"tsql_{(fn.Length > 7 ? "try_" : "")}convert('{cast}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
             case "dateadd": case "datediff": case "datepart": case "datename":
                 if (args.Count < 2) break;
                 return $"tsql_{fn.ToLowerInvariant()}('{TypeText(args[0]).ToLowerInvariant()}'" + string.Concat(args.Skip(1).Select(a => ", " + Emit(a, false))) + ")";
