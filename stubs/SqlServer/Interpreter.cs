@@ -68,6 +68,7 @@ class Engine
             Exec("PRAGMA journal_mode=WAL");
             Exec("PRAGMA foreign_keys=ON");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
+            Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
@@ -83,7 +84,7 @@ class Engine
         foreach (var f in Directory.GetFiles(Program.SchemaDir, "*.sql").OrderBy(x => Path.GetFileName(x), StringComparer.Ordinal))
         {
             int n = 0, bad = 0;
-            var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+            var batches = System.Text.RegularExpressions.Regex.Split(File.ReadAllText(f), @"^\s*GO\s*;?\s*(?:--.*)?$", System.Text.RegularExpressions.RegexOptions.Multiline | System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             foreach (var b in batches)
             {
                 if (b.Trim() == "") continue;
@@ -113,7 +114,7 @@ class Engine
 
     void SysViews()
     {
-        const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name <> '__procs' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
+        const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name NOT LIKE '!_!_%' ESCAPE '!' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
         const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, replace(lower(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, 1, instr(p.type, '(') - 1) ELSE p.type END), 'integer', 'int') AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
         Exec($"CREATE TEMP VIEW IF NOT EXISTS sysobjects AS {objs}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_objects\" AS SELECT * FROM sysobjects");
@@ -383,6 +384,7 @@ class Engine
 
     // ---- statements ----
     int tryDepth, errNo; bool xactAbort;
+    readonly HashSet<string> saves = new(StringComparer.OrdinalIgnoreCase);
     Flow RunStmts(List<Stmt> ss, Output o)
     {
         foreach (var s in ss)
@@ -437,8 +439,13 @@ class Engine
             case "raiserror": case "throw": Raise(s); return Flow.Normal;
             case "begintran": Begin(); o.TranEvent(8); return Flow.Normal;
             case "commit": if (tranCount > 0) { Commit(); if (tranCount == 0) o.TranEvent(9); } return Flow.Normal;
-            case "rollback": if (tranCount > 0) { Rollback(); o.TranEvent(10); } return Flow.Normal;
-            case "save": return Flow.Normal;
+            case "rollback":
+                if (s.B > s.A + 1 && saves.Contains(t[s.B - 1].V) && tranCount > 0) { Exec($"ROLLBACK TO {Translator.Quote(t[s.B - 1].V)}"); return Flow.Normal; }
+                if (tranCount > 0) { Rollback(); o.TranEvent(10); }
+                return Flow.Normal;
+            case "save":
+                if (tranCount == 0) throw new SqlError(628, "Cannot issue SAVE TRANSACTION when there is no active transaction.");
+                saves.Add(t[s.B - 1].V); Exec($"SAVEPOINT {Translator.Quote(t[s.B - 1].V)}"); return Flow.Normal;
             case "use": if (inSchema) return Flow.Normal; Open(Translator.NameText(t[s.A + 1])); o.EnvDb(DbName); return Flow.Normal;
             case "routine": CreateRoutine(s); return Flow.Normal;
             case "open": case "fetch": case "close": case "deallocate": Cursor(s); return Flow.Normal;
@@ -892,6 +899,12 @@ class Engine
             var q = tr.Query(t, j + 1, s.B);
             if (alter) Exec($"DROP VIEW IF EXISTS {Translator.Quote(name)}");
             Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
+            Scalar("DELETE FROM main.__viewtypes WHERE view = @v", ("@v", name));
+            if (!q.Star && q.Hints.Count > 0)
+            {
+                var cols = Run($"SELECT * FROM {Translator.Quote(name)} LIMIT 0", new Translated()).Names;
+                foreach (var (ix, ty) in q.Hints) if (ix < cols.Count) Scalar("INSERT INTO main.__viewtypes VALUES (@v, @c, @t)", ("@v", name), ("@c", cols[ix]), ("@t", ty));
+            }
             return;
         }
         var body = string.Join(" ", t.Skip(s.A).Take(s.B - s.A).Select(x => x.ToString()));
@@ -1007,7 +1020,9 @@ class Engine
                 if (t[k].Is("INCLUDE") || t[k].Is("WITH") || (t[k].Is("ON") && parts.Contains(")"))) break;
                 parts.Add(t[k].K == K.QId ? Translator.Quote(t[k].V) : t[k].K == K.Name ? Translator.Quote(t[k].Last) : t[k].ToString());
             }
-            Exec(string.Join(" ", parts).Replace("CREATE", "CREATE").Replace("INDEX", "INDEX IF NOT EXISTS", StringComparison.OrdinalIgnoreCase));
+            int ix = parts.FindIndex(p => p.Equals("INDEX", StringComparison.OrdinalIgnoreCase));
+            if (ix > 0) parts.Insert(ix + 1, "IF NOT EXISTS");
+            Exec(string.Join(" ", parts));
             return;
         }
         if (first.Is("DROP"))
@@ -1106,6 +1121,17 @@ class Engine
         {
             rowCount = r.Rows.Count;
             if (!q.Star) foreach (var (i, ty) in q.Hints) if (i < r.Decls.Count && r.Decls[i] == null) r.Decls[i] = ty;
+            if (q.Sources.Count > 0 && r.Decls.Any(d => d == null))
+            {
+                var vt = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+                using (var c = cn.CreateCommand())
+                {
+                    c.CommandText = $"SELECT col, type FROM main.__viewtypes WHERE view IN ({string.Join(", ", q.Sources.Select((_, k) => "@s" + k))})";
+                    int k = 0; foreach (var src in q.Sources) c.Parameters.AddWithValue("@s" + k++, src);
+                    using var rd = c.ExecuteReader(); while (rd.Read()) vt[rd.GetString(0)] = rd.GetString(1);
+                }
+                for (int i = 0; i < r.Decls.Count; i++) if (r.Decls[i] == null && vt.TryGetValue(r.Names[i], out var ty)) r.Decls[i] = ty;
+            }
             if (!q.Star) foreach (var (i, ty) in q.Weak) if (i < r.Decls.Count && r.Decls[i] == null && r.Rows.All(x => x[i] == null)) r.Decls[i] = ty;
             o.Result(Conv.Columns(r.Names, r.Decls, r.Rows), r.Rows, !noCount);
         }
@@ -1220,6 +1246,7 @@ class Engine
             return a[0] is long x && a[1] is long y ? (object)(x / y) : Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
         });
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
+        F("tsql_try_convert", a => { try { return Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1); } catch (SqlError) { return null; } catch (FormatException) { return null; } });
         F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
         F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
         F("tsql_getdate", a => Conv.DateStr(DateTime.Now), false);
