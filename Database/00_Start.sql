@@ -195,7 +195,27 @@ CREATE TABLE Inventory (
     Econbranch nvarchar(50) NULL,
     Accountbranch nvarchar(50) NULL,
     Cardnobranch nvarchar(50) NULL,
-    Shabanumberbranch nvarchar(50) NULL
+    Shabanumberbranch nvarchar(50) NULL,
+    bankname nvarchar(100) NULL,
+    Acountnumber nvarchar(50) NULL,
+    bankcode nvarchar(20) NULL,
+    AccountNumber nvarchar(50) NULL,
+    CardNumber nvarchar(50) NULL,
+    ManagerName nvarchar(100) NULL,
+    GLN nvarchar(20) NULL,
+    MESSAGE nvarchar(400) NULL,
+    StartTime nvarchar(10) NULL,
+    EndTime nvarchar(10) NULL,
+    Latitude float NULL,
+    Longtitude float NULL,
+    RadiusOfRollCall int NULL,
+    AllowOfRollCall bit NULL
+)
+GO
+-- Kinds of inventories (Inventory.InvClass): warehouse, branch.
+CREATE TABLE I_InvClass (
+    invClassCode smallint NOT NULL PRIMARY KEY,
+    invClassName nvarchar(50) NOT NULL
 )
 GO
 CREATE TABLE I_UserTypeInvAllow (

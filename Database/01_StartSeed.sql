@@ -21,6 +21,8 @@ VALUES (N'شركت نمونه', N'سهامي خاص', N'1.0', 0, 30, 0, 0, 0, 0)
 GO
 INSERT INTO A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) VALUES (N'1405', 0, 0, 0, 14050101, 14051229, 1405, 0)
 GO
+INSERT INTO I_InvClass (invClassCode, invClassName) VALUES (1, N'انبار')
+INSERT INTO I_InvClass (invClassCode, invClassName) VALUES (2, N'شعبه')
 INSERT INTO A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass, GroupId) VALUES (1001, N'انبار مركزي', 1, NULL)
 INSERT INTO Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag) VALUES (1, N'انبار مركزي', N'', 1001, 1, 0, 1, 1)
 INSERT INTO I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) SELECT SysCode, 1, 1, 1 FROM Z_Systems
