@@ -313,7 +313,11 @@ Public Class frmMain
         Next
         C1Ribbon1.EndInit()
         DevTools.RearangeStatusRibbon()
-        AddDashboard()
+        Try
+            AddDashboard()
+        Catch Ex As Exception
+            MsgBox(Ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight, "توجه")
+        End Try
     End Sub
 
     ' Creates the screen of a menu row by its type name, so this part needs no reference to the parts above it.
@@ -427,7 +431,11 @@ Public Class frmMain
         For Each F As Form In Main.MdiChildren
             If TypeOf F Is frmDashboardViewer Then F.Close()
         Next
-        Dim Rs As DataTable = SQLLib.SelectX("Select ReportId, Query, Dashboard From Z_Dashboards Where SysCode = " & Pub1.objConnect.SystemCode & " Order By OrderNo")
+        Dim Rs As New DataTable
+        Using Cmd As New SqlClient.SqlCommand("Select ReportId, Query, Dashboard From Z_Dashboards Where SysCode = @SysCode Order By OrderNo", Pub1.MyCn)
+            Cmd.Parameters.AddWithValue("@SysCode", Pub1.objConnect.SystemCode)
+            Call New SqlClient.SqlDataAdapter(Cmd).Fill(Rs)
+        End Using
         For Each R As DataRow In Rs.Rows
             If IsDBNull(R("Query")) OrElse IsDBNull(R("Dashboard")) Then Continue For
             DevTools.DashBoardDataSourceName = R("ReportId").ToString
