@@ -299,18 +299,19 @@ Public Module Pub1
         SanadErcal = 20
     End Enum
 
-    ' Column indexes of the goods grid of the receipt/delivery screen.
+    ' Column indexes of the goods grid of the receipt/delivery screen (frmGoodInOut.vsfGoodList); the names that grid
+    ' has no column for point at its hidden id columns (24 BaseItemID, 26 IdBaseRD, 27 GoodSubsString, 29 LcnID).
     Public Enum CodeNameCols
         GoodCode = 5
         GoodTitle = 6
-        GoodBarCod = 7
-        GoodFactory = 8
-        GoodPerceType = 9
-        GoodPerceVol = 11
         Quantity = 13
-        InvCode = 22
-        TafsKol = 28
-        TafsMoin = 28
+        GoodBarCod = 27
+        GoodFactory = 24
+        GoodPerceType = 24
+        GoodPerceVol = 24
+        InvCode = 26
+        TafsKol = 29
+        TafsMoin = 29
         GoodSpecial = 29
         TafsLastBuyPrice = 29
         TafsLastBuyPriceDate = 29
