@@ -57,7 +57,7 @@ class Engine
     void Open(string db)
     {
         cn?.Dispose();
-        DbName = db;
+        DbName = db; attached.Clear();
         string file = FileOf(db);
         lock (initLock)
         {
@@ -70,6 +70,8 @@ class Engine
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
             SysViews();
+            foreach (var other in Directory.GetFiles(Program.DataDir, "*.db").Select(Path.GetFileNameWithoutExtension).Where(n => !n.Equals(db, StringComparison.OrdinalIgnoreCase)).Take(8))
+                AttachDb(other);
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
     }
