@@ -1003,6 +1003,25 @@ class Engine
     {
         var t = s.T; int a = s.A, b = s.B;
         var first = t[a];
+        if (t[a + 1].Is("DATABASE") && !first.Is("ALTER"))
+        {
+            string db = Translator.NameText(t[a + 2]), f = FileOf(db);
+            if (first.Is("CREATE"))
+            {
+                if (File.Exists(f)) throw new SqlError(1801, $"Database '{db}' already exists. Choose a different database name.");
+                using var c = new SqliteConnection($"Data Source={f}"); c.Open();
+                using var k = c.CreateCommand(); k.CommandText = "CREATE TABLE __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)"; k.ExecuteNonQuery();
+            }
+            else if (first.Is("DROP"))
+            {
+                if (db.Equals(DbName, StringComparison.OrdinalIgnoreCase)) throw new SqlError(3702, $"Cannot drop database \"{db}\" because it is currently in use.");
+                if (attached.Remove(db)) Exec($"DETACH DATABASE {Translator.Quote(db)}");
+                if (!File.Exists(f)) throw new SqlError(3701, $"Cannot drop the database '{db}', because it does not exist or you do not have permission.");
+                SqliteConnection.ClearAllPools(); File.Delete(f);
+            }
+            return;
+        }
+        if (first.Is("ALTER") && t[a + 1].Is("DATABASE")) return;
         if ((first.Is("CREATE") || first.Is("ALTER") || first.Is("DROP")) && (t[a + 1].Is("LOGIN") || t[a + 1].Is("USER") || t[a + 1].Is("ROLE") || t[a + 1].Is("SCHEMA"))) return;
         if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
         {

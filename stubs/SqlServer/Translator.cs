@@ -261,6 +261,7 @@ class Translator
             {
                 case K.Word:
                     if (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("FROM") || ns[i - 1].T.Is("JOIN"))) cur.Sources.Add(t.V);
+                    if (t.Is("sysdatabases")) { eng.Databases(); pieces.Add(("temp.\"sys_databases\"", 0)); break; }
                     pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
                 case K.QId: pieces.Add((Quote(t.V), 0)); break;
                 case K.Name:
@@ -345,7 +346,7 @@ class Translator
     {
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
-        if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
+        if ((parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) || parts[^1].Equals("sysdatabases", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
         if (parts.Count >= 2 && parts[0].Equals("tempdb", StringComparison.OrdinalIgnoreCase) && parts[^1].ToLowerInvariant() is "sysobjects" or "objects" or "tables") return "\"tempdb_sysobjects\"";
         if (parts.Count == 3 && (parts[1].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[1].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) parts.RemoveAt(0);
         if (parts.Count == 3 && parts[0] != "" && parts[1] == "" && parts[2].StartsWith("sp_")) parts.RemoveAt(0);
