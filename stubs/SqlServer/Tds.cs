@@ -469,6 +469,8 @@ class TdsSession
                     r.U8(); c.Type = CT.Decimal; c.Prec = (byte)r.U8(); c.Scale = (byte)r.U8();
                     int n = r.U8(); if (n == 0) break;
                     int sign = r.U8(); var mag = new System.Numerics.BigInteger(r.Bytes(n - 1).Concat(new byte[] { 0 }).ToArray());
+                    var q = System.Numerics.BigInteger.DivRem(mag, System.Numerics.BigInteger.Pow(10, c.Scale), out var rem);
+                    if (rem.IsZero && q < long.MaxValue) { v = sign == 0 ? -(long)q : (long)q; break; }
                     var dv = (double)mag / Math.Pow(10, c.Scale); v = sign == 0 ? -dv : dv; break;
                 }
             case 0x28: { c.Type = CT.DateTime; int n = r.U8(); if (n == 3) v = Conv.DateStr(new DateTime(1, 1, 1).AddDays(r.U8() | (r.U8() << 8) | (r.U8() << 16))); break; }
@@ -520,7 +522,7 @@ class TdsSession
     static object Money(TdsReader r, int n)
     {
         long l = n == 4 ? (int)r.U32() : ((long)(int)r.U32() << 32) | r.U32();
-        return l / 10000.0;
+        return l % 10000 == 0 ? (object)(l / 10000) : l / 10000.0;
     }
     static object DateTimeVal(TdsReader r, int n)
     {
