@@ -543,7 +543,7 @@ class Engine
         {
             var x = t[a];
             if (x.K == K.Str) return x.V;
-            if (x.K == K.Num) return x.V.Contains('.') || x.V.Contains('e') || x.V.Contains('E') ? double.Parse(x.V, System.Globalization.CultureInfo.InvariantCulture) : long.Parse(x.V);
+            if (x.K == K.Num) return x.V.Contains('.') || x.V.Contains('e') || x.V.Contains('E') ? double.Parse(x.V, System.Globalization.CultureInfo.InvariantCulture) : (object)long.Parse(x.V);
             if (x.Is("NULL")) return null;
             if (x.K == K.Var && !x.V.StartsWith("@@") && frame.Vars.TryGetValue(x.V, out var v)) return v;
         }
