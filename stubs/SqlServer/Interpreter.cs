@@ -509,12 +509,18 @@ class Engine
         updatedCols = ev == "UPDATE" ? SplitCommas(s.T, TopLevel(s.T, s.A, s.B, "SET") + 1, TopLevel(s.T, s.A, s.B, "FROM") is int f && f > 0 ? f : TopLevel(s.T, s.A, s.B, "WHERE") is int w && w > 0 ? w : s.B).Select(p => s.T[p.a].Last).ToHashSet(StringComparer.OrdinalIgnoreCase) : null;
         bool own = tranCount == 0;
         if (own) Begin();
-        foreach (var n in new[] { "inserted", "deleted" }) { Exec($"DROP TABLE IF EXISTS temp.{n}"); Exec($"CREATE TEMP TABLE {n} AS SELECT * FROM {tq} WHERE 0"); }
-        string Row(string w) => string.Join(", ", cols.Select(c => w + "." + c));
+        foreach (var n in new[] { "inserted", "deleted" }) { Exec($"DROP TABLE IF EXISTS temp.{n}"); Exec($"CREATE TEMP TABLE {n} AS SELECT *, 0 AS __rid FROM {tq} WHERE 0"); }
+        string Row(string w) => string.Join(", ", cols.Select(c => w + "." + c)) + $", {w}.rowid";
         if (ev != "DELETE") Exec($"CREATE TEMP TRIGGER __ti AFTER {ev} ON main.{tq} BEGIN INSERT INTO inserted VALUES ({Row("NEW")}); END");
         if (ev != "INSERT") Exec($"CREATE TEMP TRIGGER __td AFTER {ev} ON main.{tq} BEGIN INSERT INTO deleted VALUES ({Row("OLD")}); END");
         try { Sql(s, o); }
         finally { Exec("DROP TRIGGER IF EXISTS temp.__ti"); Exec("DROP TRIGGER IF EXISTS temp.__td"); }
+        // a row changed twice by one statement (date columns are normalised by a second update) counts once
+        foreach (var (n, agg) in new[] { ("inserted", "MAX"), ("deleted", "MIN") })
+        {
+            Exec($"DELETE FROM temp.{n} WHERE rowid NOT IN (SELECT {agg}(rowid) FROM temp.{n} GROUP BY __rid)");
+            Exec($"ALTER TABLE temp.{n} DROP COLUMN __rid");
+        }
         try
         {
             foreach (var r in trg)
