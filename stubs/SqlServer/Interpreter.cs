@@ -192,6 +192,19 @@ class Engine
         return name;
     }
 
+    // STRING_SPLIT(s, sep) in FROM / CROSS APPLY: the pieces go into a temp table with one column, value.
+    public string Split(List<string> args, Translated t)
+    {
+        var v = Row($"SELECT {args[0]}, {args[1]}", t);
+        string name = "#split" + (++tempSeq);
+        Exec($"CREATE TEMP TABLE {Translator.Quote(name)} (value TEXT COLLATE TSQL)");
+        if (v[0] != null)
+            foreach (var part in Conv.ToStr(v[0]).Split(Conv.ToStr(v[1]) ?? ","))
+                Scalar($"INSERT INTO temp.{Translator.Quote(name)} VALUES (@v)", ("@v", part));
+        frame.Temps.Add(name);
+        return name;
+    }
+
     // ---- running SQL on SQLite ----
     class Result { public List<string> Names = new(), Decls = new(); public List<object[]> Rows = new(); public int Affected; }
 

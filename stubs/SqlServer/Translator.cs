@@ -241,6 +241,7 @@ class Translator
                     if (t.Is("INTO") && top && next != null) { cur.Into = NameText(next.T); i++; continue; }
                 }
                 if (t.Is("CURRENT_TIMESTAMP")) { pieces.Add(("tsql_getdate()", 0)); continue; }
+                if (t.Is("APPLY") && i > 0 && !ns[i - 1].Group && ns[i - 1].T.Is("CROSS")) { pieces.Add(("JOIN", 3)); continue; }
             }
             if (t.IsOp(",") && inList)
             {
@@ -404,6 +405,7 @@ class Translator
             weak = lt.K == K.Str ? "nvarchar" : lt.K == K.Num ? (lt.V.Contains('.') ? "float" : "int") : null;
         switch (fn.ToLowerInvariant())
         {
+            case "string_split": return Quote(eng.Split(args.Select(a => Emit(a, false)).ToList(), cur));
             case "update": return $"tsql_updated('{TypeText(kids)}')";
             case "cast": case "try_cast":
                 {
