@@ -1286,6 +1286,17 @@ class Engine
             return a[0] is long x && a[1] is long y ? (object)(x / y) : Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
         });
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
+        F("tsql_parse", a =>
+        {
+            if (a[1] == null) return null;
+            var ci = a[2] == null ? System.Globalization.CultureInfo.CurrentCulture : new System.Globalization.CultureInfo(Conv.ToStr(a[2]));
+            string ty = Conv.ParseType((string)a[0]).name, str = Conv.ToStr(a[1]).Trim();
+            object r = null;
+            if (ty is "datetime" or "date" or "smalldatetime" or "datetime2") { if (DateTime.TryParse(str, ci, System.Globalization.DateTimeStyles.None, out var d)) r = Conv.Cast((string)a[0], Conv.DateStr(d)); }
+            else if (double.TryParse(str, System.Globalization.NumberStyles.Any, ci, out var x)) r = Conv.Cast((string)a[0], x);
+            if (r == null && Conv.ToLong(a[3]) == 0) throw new SqlError(9819, $"Error converting string value '{str}' into data type {a[0]} using culture '{a[2]}'.");
+            return r;
+        });
         F("tsql_try_convert", a => { try { return Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1); } catch (SqlError) { return null; } catch (FormatException) { return null; } });
         F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
         F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
@@ -1329,7 +1340,12 @@ class Engine
         F("tsql_app", a => "", false);
         F("tsql_quotename", a => S(a[0], s => "[" + s.Replace("]", "]]") + "]"));
         F("tsql_concat", a => string.Concat(a.Select(v => Conv.ToStr(v) ?? "")));
-        F("tsql_format", a => a[0] == null ? null : Conv.IsNum(a[0]) ? Conv.ToDouble(a[0]).ToString(Conv.ToStr(a[1]), System.Globalization.CultureInfo.InvariantCulture) : Conv.ToDate(a[0]).ToString(Conv.ToStr(a[1]), System.Globalization.CultureInfo.InvariantCulture));
+        F("tsql_format", a =>
+        {
+            if (a[0] == null) return null;
+            var ci = a.Length > 2 && a[2] != null ? new System.Globalization.CultureInfo(Conv.ToStr(a[2])) : System.Globalization.CultureInfo.InvariantCulture;
+            return Conv.IsNum(a[0]) ? Conv.ToDouble(a[0]).ToString(Conv.ToStr(a[1]), ci) : Conv.ToDate(a[0]).ToString(Conv.ToStr(a[1]), ci);
+        });
         F("tsql_eomonth", a => { var d = Conv.ToDate(a[0]); return Conv.DateStr(new DateTime(d.Year, d.Month, DateTime.DaysInMonth(d.Year, d.Month))); });
         F("tsql_error_message", a => lastError?.Message, false);
         F("tsql_error_number", a => (long?)lastError?.Number, false);

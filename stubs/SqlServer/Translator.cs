@@ -414,6 +414,13 @@ class Translator
                     cast = TypeText(kids.Skip(at + 1).ToList());
                     return $"tsql_{(fn.Length > 4 ? "try_" : "")}convert('{cast}', {Emit(kids.Take(at).ToList(), false)})";
                 }
+            case "parse": case "try_parse":
+                {
+                    int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS")), us = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("USING"));
+                    if (at < 0) break;
+                    cast = TypeText(kids.Skip(at + 1).Take((us < 0 ? kids.Count : us) - at - 1).ToList());
+                    return $"tsql_parse('{cast}', {Emit(kids.Take(at).ToList(), false)}, {(us < 0 ? "NULL" : Emit(kids.Skip(us + 1).ToList(), false))}, {(fn.Length > 5 ? 1 : 0)})";
+                }
             case "convert": case "try_convert":
                 if (args.Count < 2) break;
                 cast = TypeText(args[0]);
