@@ -57,7 +57,7 @@ class Engine
     void Open(string db)
     {
         cn?.Dispose();
-        DbName = db;
+        DbName = db; attached.Clear();
         string file = FileOf(db);
         lock (initLock)
         {
@@ -70,6 +70,8 @@ class Engine
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
             SysViews();
+            foreach (var other in Directory.GetFiles(Program.DataDir, "*.db").Select(Path.GetFileNameWithoutExtension).Where(n => !n.Equals(db, StringComparison.OrdinalIgnoreCase)).Take(8))
+                AttachDb(other);
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
     }
@@ -186,6 +188,19 @@ class Engine
             }
         }
         finally { DropTemps(f); frame = keep; }
+        frame.Temps.Add(name);
+        return name;
+    }
+
+    // STRING_SPLIT(s, sep) in FROM / CROSS APPLY: the pieces go into a temp table with one column, value.
+    public string Split(List<string> args, Translated t)
+    {
+        var v = Row($"SELECT {args[0]}, {args[1]}", t);
+        string name = "#split" + (++tempSeq);
+        Exec($"CREATE TEMP TABLE {Translator.Quote(name)} (value TEXT COLLATE TSQL)");
+        if (v[0] != null)
+            foreach (var part in Conv.ToStr(v[0]).Split(Conv.ToStr(v[1]) ?? ","))
+                Scalar($"INSERT INTO temp.{Translator.Quote(name)} VALUES (@v)", ("@v", part));
         frame.Temps.Add(name);
         return name;
     }
@@ -507,12 +522,18 @@ class Engine
         updatedCols = ev == "UPDATE" ? SplitCommas(s.T, TopLevel(s.T, s.A, s.B, "SET") + 1, TopLevel(s.T, s.A, s.B, "FROM") is int f && f > 0 ? f : TopLevel(s.T, s.A, s.B, "WHERE") is int w && w > 0 ? w : s.B).Select(p => s.T[p.a].Last).ToHashSet(StringComparer.OrdinalIgnoreCase) : null;
         bool own = tranCount == 0;
         if (own) Begin();
-        foreach (var n in new[] { "inserted", "deleted" }) { Exec($"DROP TABLE IF EXISTS temp.{n}"); Exec($"CREATE TEMP TABLE {n} AS SELECT * FROM {tq} WHERE 0"); }
-        string Row(string w) => string.Join(", ", cols.Select(c => w + "." + c));
+        foreach (var n in new[] { "inserted", "deleted" }) { Exec($"DROP TABLE IF EXISTS temp.{n}"); Exec($"CREATE TEMP TABLE {n} AS SELECT *, 0 AS __rid FROM {tq} WHERE 0"); }
+        string Row(string w) => string.Join(", ", cols.Select(c => w + "." + c)) + $", {w}.rowid";
         if (ev != "DELETE") Exec($"CREATE TEMP TRIGGER __ti AFTER {ev} ON main.{tq} BEGIN INSERT INTO inserted VALUES ({Row("NEW")}); END");
         if (ev != "INSERT") Exec($"CREATE TEMP TRIGGER __td AFTER {ev} ON main.{tq} BEGIN INSERT INTO deleted VALUES ({Row("OLD")}); END");
         try { Sql(s, o); }
         finally { Exec("DROP TRIGGER IF EXISTS temp.__ti"); Exec("DROP TRIGGER IF EXISTS temp.__td"); }
+        // a row changed twice by one statement (date columns are normalised by a second update) counts once
+        foreach (var (n, agg) in new[] { ("inserted", "MAX"), ("deleted", "MIN") })
+        {
+            Exec($"DELETE FROM temp.{n} WHERE rowid NOT IN (SELECT {agg}(rowid) FROM temp.{n} GROUP BY __rid)");
+            Exec($"ALTER TABLE temp.{n} DROP COLUMN __rid");
+        }
         try
         {
             foreach (var r in trg)
@@ -541,7 +562,7 @@ class Engine
         {
             var x = t[a];
             if (x.K == K.Str) return x.V;
-            if (x.K == K.Num) return x.V.Contains('.') || x.V.Contains('e') || x.V.Contains('E') ? double.Parse(x.V, System.Globalization.CultureInfo.InvariantCulture) : long.Parse(x.V);
+            if (x.K == K.Num) return x.V.Contains('.') || x.V.Contains('e') || x.V.Contains('E') ? double.Parse(x.V, System.Globalization.CultureInfo.InvariantCulture) : (object)long.Parse(x.V);
             if (x.Is("NULL")) return null;
             if (x.K == K.Var && !x.V.StartsWith("@@") && frame.Vars.TryGetValue(x.V, out var v)) return v;
         }
@@ -1001,6 +1022,25 @@ class Engine
     {
         var t = s.T; int a = s.A, b = s.B;
         var first = t[a];
+        if (t[a + 1].Is("DATABASE") && !first.Is("ALTER"))
+        {
+            string db = Translator.NameText(t[a + 2]), f = FileOf(db);
+            if (first.Is("CREATE"))
+            {
+                if (File.Exists(f)) throw new SqlError(1801, $"Database '{db}' already exists. Choose a different database name.");
+                using var c = new SqliteConnection($"Data Source={f}"); c.Open();
+                using var k = c.CreateCommand(); k.CommandText = "CREATE TABLE __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)"; k.ExecuteNonQuery();
+            }
+            else if (first.Is("DROP"))
+            {
+                if (db.Equals(DbName, StringComparison.OrdinalIgnoreCase)) throw new SqlError(3702, $"Cannot drop database \"{db}\" because it is currently in use.");
+                if (attached.Remove(db)) Exec($"DETACH DATABASE {Translator.Quote(db)}");
+                if (!File.Exists(f)) throw new SqlError(3701, $"Cannot drop the database '{db}', because it does not exist or you do not have permission.");
+                SqliteConnection.ClearAllPools(); File.Delete(f);
+            }
+            return;
+        }
+        if (first.Is("ALTER") && t[a + 1].Is("DATABASE")) return;
         if ((first.Is("CREATE") || first.Is("ALTER") || first.Is("DROP")) && (t[a + 1].Is("LOGIN") || t[a + 1].Is("USER") || t[a + 1].Is("ROLE") || t[a + 1].Is("SCHEMA"))) return;
         if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
         {
@@ -1246,6 +1286,17 @@ class Engine
             return a[0] is long x && a[1] is long y ? (object)(x / y) : Conv.ToDouble(a[0]) / Conv.ToDouble(a[1]);
         });
         F("tsql_convert", a => Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1));
+        F("tsql_parse", a =>
+        {
+            if (a[1] == null) return null;
+            var ci = a[2] == null ? System.Globalization.CultureInfo.CurrentCulture : new System.Globalization.CultureInfo(Conv.ToStr(a[2]));
+            string ty = Conv.ParseType((string)a[0]).name, str = Conv.ToStr(a[1]).Trim();
+            object r = null;
+            if (ty is "datetime" or "date" or "smalldatetime" or "datetime2") { if (DateTime.TryParse(str, ci, System.Globalization.DateTimeStyles.None, out var d)) r = Conv.Cast((string)a[0], Conv.DateStr(d)); }
+            else if (double.TryParse(str, System.Globalization.NumberStyles.Any, ci, out var x)) r = Conv.Cast((string)a[0], x);
+            if (r == null && Conv.ToLong(a[3]) == 0) throw new SqlError(9819, $"Error converting string value '{str}' into data type {a[0]} using culture '{a[2]}'.");
+            return r;
+        });
         F("tsql_try_convert", a => { try { return Conv.Cast((string)a[0], a[1], a.Length > 2 && a[2] != null ? (int)Conv.ToLong(a[2]) : -1); } catch (SqlError) { return null; } catch (FormatException) { return null; } });
         F("tsql_len", a => S(a[0], s => (long)s.TrimEnd(' ').Length));
         F("tsql_datalength", a => a[0] is byte[] bb ? bb.Length : S(a[0], s => (long)s.Length));
@@ -1289,7 +1340,12 @@ class Engine
         F("tsql_app", a => "", false);
         F("tsql_quotename", a => S(a[0], s => "[" + s.Replace("]", "]]") + "]"));
         F("tsql_concat", a => string.Concat(a.Select(v => Conv.ToStr(v) ?? "")));
-        F("tsql_format", a => a[0] == null ? null : Conv.IsNum(a[0]) ? Conv.ToDouble(a[0]).ToString(Conv.ToStr(a[1]), System.Globalization.CultureInfo.InvariantCulture) : Conv.ToDate(a[0]).ToString(Conv.ToStr(a[1]), System.Globalization.CultureInfo.InvariantCulture));
+        F("tsql_format", a =>
+        {
+            if (a[0] == null) return null;
+            var ci = a.Length > 2 && a[2] != null ? new System.Globalization.CultureInfo(Conv.ToStr(a[2])) : System.Globalization.CultureInfo.InvariantCulture;
+            return Conv.IsNum(a[0]) ? Conv.ToDouble(a[0]).ToString(Conv.ToStr(a[1]), ci) : Conv.ToDate(a[0]).ToString(Conv.ToStr(a[1]), ci);
+        });
         F("tsql_eomonth", a => { var d = Conv.ToDate(a[0]); return Conv.DateStr(new DateTime(d.Year, d.Month, DateTime.DaysInMonth(d.Year, d.Month))); });
         F("tsql_error_message", a => lastError?.Message, false);
         F("tsql_error_number", a => (long?)lastError?.Number, false);
