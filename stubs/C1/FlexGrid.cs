@@ -320,8 +320,8 @@ namespace C1.Win.C1FlexGrid
         public string Name { get => name; set => name = value; }
         public string Caption
         {
-            get => grid != null && grid.Rows.Fixed > 0 && index >= 0 ? Convert.ToString(grid[0, index]) : caption;
-            set { caption = value; if (grid != null && grid.Rows.Fixed > 0 && index >= 0) grid[0, index] = value; }
+            get => grid != null && grid.Rows.Fixed > 0 && grid.Rows.Count > 0 && index >= 0 ? Convert.ToString(grid[0, index]) : caption;
+            set { caption = value; if (grid != null && grid.Rows.Fixed > 0 && grid.Rows.Count > 0 && index >= 0) grid[0, index] = value; }
         }
         public int Width { get => width; set { width = value; grid?.Changed(); } }
         public int WidthDisplay { get => width < 0 ? grid.Cols.DefaultSize : width; set => Width = value; }
