@@ -462,6 +462,17 @@ namespace C1.Win.C1FlexGrid
                     }
                     PaintCell(g, r, c, rc, st, text, DrawCellFlags.All);
                 }
+            if (ShowErrors && (GetRowErrorInfo != null || GetCellErrorInfo != null))
+                foreach (var lr in lRows)
+                {
+                    if (lr[0] < rows.Fixed || lCols.Count == 0) continue;
+                    var re = new GetErrorInfoEventArgs(lr[0], -1); GetRowErrorInfo?.Invoke(this, re);
+                    var text = re.ErrorText;
+                    if (string.IsNullOrEmpty(text) && GetCellErrorInfo != null) foreach (var lc in lCols) { var ce = new GetErrorInfoEventArgs(lr[0], lc[0]); GetCellErrorInfo(this, ce); if (!string.IsNullOrEmpty(ce.ErrorText)) { text = ce.ErrorText; break; } }
+                    if (string.IsNullOrEmpty(text)) continue;
+                    var rc = Mirror(lCols[0][1], lr[1], lCols[0][2], lr[2]);
+                    TextRenderer.DrawText(g, "!", new Font(Font, FontStyle.Bold), rc, Color.Red, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+                }
             if (Focused && row >= 0 && col >= 0 && FocusRect != FocusRectEnum.None && editor == null)
             {
                 var rc = GetCellRect(row, col); if (!rc.IsEmpty) ControlPaint.DrawFocusRectangle(g, new Rectangle(rc.X + 1, rc.Y + 1, rc.Width - 3, rc.Height - 3));
@@ -507,10 +518,20 @@ namespace C1.Win.C1FlexGrid
         protected override void OnLostFocus(EventArgs e) { base.OnLostFocus(e); Invalidate(); }
 
         // ---- mouse and keys
-        bool mouseSelecting;
+        bool mouseSelecting, sizingCursor; int sizingCol = -1, sizingX, sizingW; Cursor oldCursor;
+        int ColBorderAt(int x, int y)
+        {
+            if (AllowResizing == AllowResizingEnum.None || AllowResizing == AllowResizingEnum.Rows || AllowResizing == AllowResizingEnum.RowsUniform) return -1;
+            Arrange();
+            if (lRows.Count == 0 || rows.Fixed == 0 || y >= FixedH) return -1;
+            foreach (var lc in lCols) { var rc = Mirror(lc[1], 0, lc[2], 1); int edge = Rtl ? rc.Left : rc.Right; if (Math.Abs(x - edge) <= 3 && cols[lc[0]].AllowResizing) return lc[0]; }
+            return -1;
+        }
         protected override void OnMouseDown(MouseEventArgs e)
         {
             if (editor == null) Focus();
+            sizingCol = e.Button == MouseButtons.Left ? ColBorderAt(e.X, e.Y) : -1;
+            if (sizingCol >= 0) { sizingX = e.X; sizingW = cols[sizingCol].WidthDisplay; return; }
             base.OnMouseDown(e);
             var h = HitTest(e.X, e.Y); if (h.Row < 0 || h.Column < 0) return;
             var bm = new RowColEventArgs(h.Row, h.Column); BeforeMouseDown?.Invoke(this, bm); if (bm.Cancel) return;
@@ -544,12 +565,15 @@ namespace C1.Win.C1FlexGrid
         }
         protected override void OnMouseMove(MouseEventArgs e)
         {
+            if (sizingCol >= 0) { cols[sizingCol].Width = Math.Max(4, sizingW + (Rtl ? sizingX - e.X : e.X - sizingX)); return; }
+            bool edge = ColBorderAt(e.X, e.Y) >= 0;
+            if (edge != sizingCursor) { sizingCursor = edge; if (edge) { oldCursor = Cursor; Cursor = Cursors.VSplit; } else Cursor = oldCursor; }
             base.OnMouseMove(e);
             var h = HitTest(e.X, e.Y); MouseRow = h.Row; MouseCol = h.Column;
             if (mouseSelecting && e.Button == MouseButtons.Left && h.Row >= rows.Fixed && h.Column >= cols.Fixed && (h.Row != rowSel || h.Column != colSel) && SelectionMode != SelectionModeEnum.Cell)
                 Select(row, col, h.Row, h.Column, false);
         }
-        protected override void OnMouseUp(MouseEventArgs e) { mouseSelecting = false; base.OnMouseUp(e); }
+        protected override void OnMouseUp(MouseEventArgs e) { mouseSelecting = false; if (sizingCol >= 0) { sizingCol = -1; return; } base.OnMouseUp(e); }
         protected override void OnMouseWheel(MouseEventArgs e)
         {
             base.OnMouseWheel(e);
