@@ -260,9 +260,9 @@ namespace C1.Win.C1FlexGrid
         }
         bool FitsRows(int from, int to) { int h = DataH - FixedH; for (int k = from; k <= to; k++) h -= rows[vRows[k]].HeightDisplay; return h >= 0; }
         bool FitsCols(int from, int to) { int w = DataW - FixedW; for (int k = from; k <= to; k++) w -= cols[vCols[k]].WidthDisplay; return w >= 0; }
-        public int TopRow { get { Arrange(); return vRows.Count > 0 ? vRows[Math.Min(vsb.Value, vRows.Count - 1)] : -1; } set { int k = vRows.IndexOf(value); if (k >= 0) { Arrange(); vsb.Value = Math.Min(k, Math.Max(0, vsb.Maximum - vsb.LargeChange + 1)); Invalidate(); } } }
+        public int TopRow { get { Arrange(); return vRows.Count > 0 ? vRows[Math.Min(vsb.Value, vRows.Count - 1)] : -1; } set { Arrange(); int k = vRows.IndexOf(value); if (k >= 0) { vsb.Value = Math.Min(k, Math.Max(0, vsb.Maximum - vsb.LargeChange + 1)); Invalidate(); } } }
         public int BottomRow { get { Arrange(); return lRows.Count > 0 ? lRows[lRows.Count - 1][0] : -1; } }
-        public int LeftCol { get { Arrange(); return vCols.Count > 0 ? vCols[Math.Min(hsb.Value, vCols.Count - 1)] : -1; } set { int k = vCols.IndexOf(value); if (k >= 0) { hsb.Value = Math.Min(k, hsb.Maximum); Invalidate(); } } }
+        public int LeftCol { get { Arrange(); return vCols.Count > 0 ? vCols[Math.Min(hsb.Value, vCols.Count - 1)] : -1; } set { Arrange(); int k = vCols.IndexOf(value); if (k >= 0) { hsb.Value = Math.Min(k, Math.Max(0, hsb.Maximum - hsb.LargeChange + 1)); Invalidate(); } } }
         public int RightCol { get { Arrange(); return lCols.Count > 0 ? lCols[lCols.Count - 1][0] : -1; } }
         public int MouseRow { get; private set; } = -1;
         public int MouseCol { get; private set; } = -1;
@@ -530,6 +530,7 @@ namespace C1.Win.C1FlexGrid
         protected override void OnMouseDown(MouseEventArgs e)
         {
             if (editor == null) Focus();
+            var hm = HitTest(e.X, e.Y); MouseRow = hm.Row; MouseCol = hm.Column;
             sizingCol = e.Button == MouseButtons.Left ? ColBorderAt(e.X, e.Y) : -1;
             if (sizingCol >= 0) { sizingX = e.X; sizingW = cols[sizingCol].WidthDisplay; return; }
             base.OnMouseDown(e);
