@@ -271,7 +271,7 @@ namespace C1.Win.C1FlexGrid.Classic
         {
             set
             {
-                if (value == SortSettings.flexSortNone) return;
+                if (value == SortSettings.flexSortNone || Col < 0) return;
                 int c1 = Math.Min(Col, ColSel), c2 = Math.Max(Col, ColSel);
                 if (value == SortSettings.flexSortUseColSort) base.Sort(SortFlags.UseColSort, c1, c2);
                 else base.Sort((int)value % 2 == 0 ? SortFlags.Descending : SortFlags.Ascending, c1, c2);

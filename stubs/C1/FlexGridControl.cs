@@ -436,7 +436,7 @@ namespace C1.Win.C1FlexGrid
             }
             if (s.BackColor.IsEmpty) s.BackColor = BackColor;
             if (s.ForeColor.IsEmpty) s.ForeColor = ForeColor;
-            if (s.Font == null) s.Font = R.isNode && r >= rows.Fixed ? new Font(Font, FontStyle.Bold) : Font;
+            if (s.Font == null) s.Font = R.isNode && r >= rows.Fixed ? Bold : Font;
             return s;
         }
         protected override void OnPaint(PaintEventArgs e)
@@ -471,7 +471,7 @@ namespace C1.Win.C1FlexGrid
                     if (string.IsNullOrEmpty(text) && GetCellErrorInfo != null) foreach (var lc in lCols) { var ce = new GetErrorInfoEventArgs(lr[0], lc[0]); GetCellErrorInfo(this, ce); if (!string.IsNullOrEmpty(ce.ErrorText)) { text = ce.ErrorText; break; } }
                     if (string.IsNullOrEmpty(text)) continue;
                     var rc = Mirror(lCols[0][1], lr[1], lCols[0][2], lr[2]);
-                    TextRenderer.DrawText(g, "!", new Font(Font, FontStyle.Bold), rc, Color.Red, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
+                    TextRenderer.DrawText(g, "!", Bold, rc, Color.Red, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
                 }
             if (Focused && row >= 0 && col >= 0 && FocusRect != FocusRectEnum.None && editor == null)
             {
@@ -512,6 +512,8 @@ namespace C1.Win.C1FlexGrid
             f |= h == 1 ? TextFormatFlags.HorizontalCenter : h == 2 ? TextFormatFlags.Right : TextFormatFlags.Left;
             TextRenderer.DrawText(g, text, st.Font, inner, st.ForeColor, f);
         }
+        Font bold;
+        Font Bold => bold != null && bold.FontFamily.Equals(Font.FontFamily) && bold.Size == Font.Size ? bold : (bold = new Font(Font, FontStyle.Bold));
         protected override void OnResize(EventArgs e) { base.OnResize(e); FinishEditing(); Invalidate(); }
         protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); Invalidate(); }
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Invalidate(); }
@@ -938,12 +940,13 @@ namespace C1.Win.C1FlexGrid
         readonly List<Tuple<Row, SubtotalEventArgs>> pending = new List<Tuple<Row, SubtotalEventArgs>>();
         internal void ApplyOutline()
         {
-            var hideBelow = int.MaxValue;
-            for (int i = rows.Fixed; i < rows.Count; i++)
+            bool below = SubtotalPosition == SubtotalPositionEnum.BelowData;
+            var hide = int.MaxValue;
+            for (int k = rows.Fixed; k < rows.Count; k++)
             {
-                var R = rows[i];
-                if (R.isNode) { if (R.level <= hideBelow) { R.outlineHidden = false; hideBelow = R.collapsed ? R.level : int.MaxValue; } else R.outlineHidden = true; }
-                else R.outlineHidden = hideBelow != int.MaxValue;
+                var R = rows[below ? rows.Count - 1 - k + rows.Fixed : k];
+                if (R.isNode) { if (R.level <= hide) { R.outlineHidden = false; hide = R.collapsed ? R.level : int.MaxValue; } else R.outlineHidden = true; }
+                else R.outlineHidden = hide != int.MaxValue;
             }
             Changed();
         }
