@@ -603,7 +603,7 @@ namespace C1.Win.C1FlexGrid
             switch (e.KeyCode)
             {
                 case Keys.Up: rs = NextRow(rs, -1); break;
-                case Keys.Down: rs = NextRow(rs, 1); break;
+                case Keys.Down: if (AllowAddNew && AllowEditing && !ext && rs == vRows.LastOrDefault() && !AddNewRow()) return; rs = NextRow(rs, 1); break;
                 case Keys.Left: cs = NextCol(cs, Rtl ? 1 : -1); break;
                 case Keys.Right: cs = NextCol(cs, Rtl ? -1 : 1); break;
                 case Keys.PageUp: rs = NextRow(rs, -Math.Max(1, lRows.Count - rows.Fixed - 1)); break;
@@ -614,13 +614,24 @@ namespace C1.Win.C1FlexGrid
                 case Keys.Tab: if (KeyActionTab == KeyActionEnum.None) return; cs = NextCol(cs, e.Shift ? -1 : 1); ext = false; break;
                 case Keys.F2: StartEditing(row, col); e.Handled = true; return;
                 case Keys.Space: if (GetCellCheck(row, col) != CheckEnum.None) { ToggleCheck(row, col); e.Handled = true; } return;
-                case Keys.Delete: if (AllowDelete && row >= rows.Fixed) { DeleteRow(row); e.Handled = true; } return;
+                case Keys.Delete:
+                    var sel = Selection; var m = SelectionMode;
+                    bool whole = m == SelectionModeEnum.Row || m == SelectionModeEnum.RowRange || m == SelectionModeEnum.ListBox || (sel.LeftCol <= cols.Fixed && sel.RightCol >= cols.Count - 1);
+                    if (AllowDelete && row >= rows.Fixed && whole) { for (int k = sel.BottomRow; k >= Math.Max(rows.Fixed, sel.TopRow); k--) DeleteRow(k); e.Handled = true; }
+                    return;
                 case Keys.C: if (e.Control && AutoClipboard) { Clipboard.SetText(Selection.Clip); e.Handled = true; } return;
                 case Keys.V: if (e.Control && AutoClipboard && AllowEditing && Clipboard.ContainsText()) { var s = Selection; s.Clip = Clipboard.GetText(); e.Handled = true; } return;
                 default: return;
             }
             e.Handled = true;
             if (ext) Select(row, col, rs, cs, true); else Select(rs, cs);
+        }
+        bool AddNewRow()
+        {
+            var e = new RowColEventArgs(rows.Count, col); BeforeAddRow?.Invoke(this, e); if (e.Cancel) return false;
+            if (view != null) { var dr = view.Table.NewRow(); view.Table.Rows.Add(dr); } else rows.Add();
+            Arrange(); AfterAddRow?.Invoke(this, new RowColEventArgs(rows.Count - 1, col));
+            return true;
         }
         void DeleteRow(int r)
         {
