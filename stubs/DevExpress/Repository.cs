@@ -205,11 +205,22 @@ namespace DevExpress.XtraEditors.Repository
     public class RepositoryItemGridLookUpEdit : RepositoryItemLookUpEditBase
     {
         // The popup grid view; its type lives with the grid (stubs/DevExpressGrid), so it is held as Object here.
-        public object View { get; set; }
+        // Until the designer gives one, a plain list of columns stands for it.
+        public object View { get; set; } = new LookUpPopupView();
         public object PopupView { get => View; set => View = value; }
         public GridLookUpViewType ViewType { get; set; }
-        public void PopulateViewColumns() { }
+        public void PopulateViewColumns()
+        {
+            if (!(View is LookUpPopupView v)) return;
+            v.Columns.Clear();
+            foreach (PropertyDescriptor p in ListBindingHelper.GetListItemProperties(DataSource)) v.Columns.Add(new LookUpColumnInfo(p.Name, p.Name));
+        }
         protected internal override BaseEdit CreateEditor() => new GridLookUpEdit();
+    }
+
+    public class LookUpPopupView
+    {
+        public LookUpColumnInfoCollection Columns { get; } = new LookUpColumnInfoCollection();
     }
 
     public class RepositoryItemSearchLookUpEdit : RepositoryItemGridLookUpEdit
