@@ -236,7 +236,6 @@ namespace DevExpress.XtraEditors.Controls.Native { }
 namespace DevExpress.XtraEditors.Mask
 {
     public enum MaskType { None, DateTime, DateTimeAdvancingCaret, Numeric, RegEx, Regular, Simple, Custom }
-    public enum AutoCompleteType { Default, None, Strong, Optimistic }
     public class MaskProperties
     {
         public MaskType MaskType { get; set; }

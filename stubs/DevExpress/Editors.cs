@@ -16,9 +16,7 @@ using DevExpress.XtraEditors.Repository;
 namespace DevExpress.XtraEditors
 {
     public enum ImageLocation { Default, TopCenter, TopLeft, TopRight, MiddleCenter, MiddleLeft, MiddleRight, BottomCenter, BottomLeft, BottomRight }
-    public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
     public enum LabelAutoSizeMode { Default, None, Horizontal, Vertical }
-    public enum LabelLineOrientation { Default, Horizontal, Vertical }
     public enum RadioGroupItemsLayout { Default, Column, Flow }
     public enum PopupWidthMode { Default, UseEditorWidth, ContentWidth }
     public enum SplitPanelVisibility { Both, Panel1, Panel2 }
@@ -33,8 +31,6 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public bool ShowMdiChildCaptionInParentTitle { get; set; }
     }
-    public enum FormShowMode { Default, AfterInitialization }
-    public class ImageOptionsForm { public Image Image { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; }
 
     public class SimpleButtonImageOptions
     {

@@ -26,8 +26,6 @@ namespace DevExpress.XtraLayout.Utils
 
 namespace DevExpress.XtraLayout
 {
-    public enum TextAlignModeItem { UseParentOptions, AutoSize, CustomSize, AlignInGroups }
-    public enum SizeConstraintsType { Default, SupportHorzAlignment, Custom }
 
     public class BaseLayoutItem : Component, ISupportInitialize
     {
@@ -60,7 +58,6 @@ namespace DevExpress.XtraLayout
     {
         public int TextToControlDistance { get; set; }
     }
-    public enum TextAlignModeGroup { UseParentOptions, AlignLocal, AlignWithChildren, AutoSize, CustomSize }
 
     public class LayoutItemCollection : List<BaseLayoutItem>
     {

@@ -67,12 +67,7 @@ namespace DevExpress.XtraEditors.Repository
         public void BeginInit() { inits++; updates++; }
         public void EndInit() { EndUpdate(); if (inits > 0) inits--; }
         // The text a grid cell or a standalone editor shows for a value.
-        public virtual string GetDisplayText(object editValue)
-        {
-            string text = editValue == null || editValue is DBNull ? NullText : DisplayFormat.GetDisplayText(editValue);
-            return text;
-        }
-        public string GetDisplayText(FormatInfo format, object editValue) => format != null && editValue != null ? format.GetDisplayText(editValue) : GetDisplayText(editValue);
+        public virtual string GetDisplayText(object editValue) => editValue == null || editValue is DBNull ? NullText : DisplayFormat.GetDisplayText(editValue);
         protected internal virtual BaseEdit CreateEditor() => new TextEdit();
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
         // An editor that works with these settings, for the grid (stubs/DevExpressGrid) to edit a cell with.
@@ -239,7 +234,6 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueGrayed { get; set; }
         public StyleIndeterminate NullStyle { get; set; }
         public CheckStyles CheckStyle { get; set; }
-        public ImageOptionsCheck ImageOptions { get; } = new ImageOptionsCheck();
         public event EventHandler CheckedChanged, CheckStateChanged;
         internal void RaiseCheckedChanged(object s) { CheckedChanged?.Invoke(s, EventArgs.Empty); CheckStateChanged?.Invoke(s, EventArgs.Empty); }
         internal CheckState StateOf(object v)
@@ -254,9 +248,6 @@ namespace DevExpress.XtraEditors.Repository
         public override string GetDisplayText(object editValue) => StateOf(editValue) == CheckState.Checked ? "Checked" : "Unchecked";
         protected internal override BaseEdit CreateEditor() => new CheckEdit();
     }
-    public class CheckBoxOptions { public CheckBoxStyle Style { get; set; } public object SvgImageSize { get; set; } }
-    public enum CheckBoxStyle { Default, CheckBox, Radio, Custom, SvgCheckBox1, SvgToggle1, SvgStar1 }
-    public class ImageOptionsCheck { public Image ImageChecked { get; set; } public Image ImageUnchecked { get; set; } public Image ImageGrayed { get; set; } }
 
     public class RepositoryItemToggleSwitch : RepositoryItemCheckEdit
     {
