@@ -631,6 +631,7 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemMemoEdit();
         public new RepositoryItemMemoEdit Properties => (RepositoryItemMemoEdit)base.Properties;
         public string[] Lines { get => Box.Lines; set => Box.Lines = value; }
+        protected internal override void OnPropertiesChanged() { Box.ScrollBars = Properties.ScrollBars; Box.WordWrap = Properties.WordWrap != DefaultBoolean.False; Box.AcceptsTab = Properties.AcceptsTab; base.OnPropertiesChanged(); }
     }
 
     public class MemoExEdit : PopupBaseEdit
