@@ -96,7 +96,7 @@ namespace DevExpress.XtraGrid
         public bool ShowOnlyPredefinedDetails { get; set; }
         public bool IsPrintingAvailable => true;
 
-        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); View?.EnsureRows(); }
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); View?.ColumnsChanged(); View?.EnsureRows(); }
         internal void UpdateNavigator(int pos, int count)
         {
             foreach (Control b in navPanel.Controls) if (b.Tag is string t && (t == "+" || t == "-"))

@@ -30,8 +30,9 @@ namespace DevExpress.XtraGrid.Columns
         int visibleIndex = -1, width = 75; bool visible; ColumnSortOrder sortOrder;
         public GridColumn() { Summary = new GridColumnSummaryItemCollection(this); }
         public string Name { get; set; } = "";
-        public string FieldName { get; set; } = "";
-        public string Caption { get; set; } = "";
+        string fieldName = "", caption = ""; RepositoryItem edit;
+        public string FieldName { get => fieldName; set { fieldName = value ?? ""; Changed(); } }
+        public string Caption { get => caption; set { caption = value ?? ""; Changed(); } }
         public string CustomizationCaption { get; set; }
         public string ToolTip { get; set; }
         public object Tag { get; set; }
@@ -50,7 +51,7 @@ namespace DevExpress.XtraGrid.Columns
         public string UnboundExpression { get; set; }
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public FormatInfo GroupFormat { get; } = new FormatInfo();
-        public RepositoryItem ColumnEdit { get; set; }
+        public RepositoryItem ColumnEdit { get => edit; set { edit = value; Changed(); } }
         public RepositoryItem RealColumnEdit => ColumnEdit;
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();

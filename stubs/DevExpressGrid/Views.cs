@@ -760,6 +760,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         internal bool UiBeginEdit(int r, int k)
         {
+            if (k >= shownCols.Count || CellReadOnly(shownCols[k])) return false;
             var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e);
             if (e.Cancel || ShowInplace(r, k)) return false;
             var t = Shown; var c = k < shownCols.Count ? shownCols[k] : null;
