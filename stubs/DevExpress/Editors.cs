@@ -16,68 +16,20 @@ using DevExpress.XtraEditors.Repository;
 namespace DevExpress.XtraEditors
 {
     public enum ImageLocation { Default, TopCenter, TopLeft, TopRight, MiddleCenter, MiddleLeft, MiddleRight, BottomCenter, BottomLeft, BottomRight }
-    public enum ImageAlignToText { None, LeftTop, LeftCenter, LeftBottom, RightTop, RightCenter, RightBottom, TopLeft, TopCenter, TopRight, BottomLeft, BottomCenter, BottomRight }
     public enum LabelAutoSizeMode { Default, None, Horizontal, Vertical }
-    public enum LabelLineOrientation { Default, Horizontal, Vertical }
     public enum RadioGroupItemsLayout { Default, Column, Flow }
     public enum PopupWidthMode { Default, UseEditorWidth, ContentWidth }
     public enum SplitPanelVisibility { Both, Panel1, Panel2 }
     public enum SplitFixedPanel { None, Panel1, Panel2 }
     public enum FindMode { Default, Always, FindClick }
     public enum HighlightStyle { Default, Standard, Skinned }
-    public enum BaseButtonImageLocation { Default }
 
     public class XtraForm : Form
     {
         public XtraForm() { }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public bool AllowFormSkin { get; set; }
-        public bool AllowMdiBar { get; set; }
         public bool ShowMdiChildCaptionInParentTitle { get; set; }
-        public FormShowMode FormShowMode { get; set; }
-        public ImageOptionsForm IconOptions { get; } = new ImageOptionsForm();
-    }
-    public enum FormShowMode { Default, AfterInitialization }
-    public class ImageOptionsForm { public Image Image { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; }
-
-    public class XtraUserControl : UserControl
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-    }
-
-    public class XtraScrollableControl : ScrollableControl
-    {
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-    }
-
-    public static class XtraMessageBox
-    {
-        public static bool AllowHtmlText { get; set; }
-        public static DefaultBoolean SmartTextWrap { get; set; }
-        public static DialogResult Show(string text) => MessageBox.Show(text);
-        public static DialogResult Show(string text, string caption) => MessageBox.Show(text, caption);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(text, caption, buttons);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
-        public static DialogResult Show(string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton def) => MessageBox.Show(text, caption, buttons, icon, def);
-        public static DialogResult Show(IWin32Window owner, string text) => MessageBox.Show(owner, text);
-        public static DialogResult Show(IWin32Window owner, string text, string caption) => MessageBox.Show(owner, text, caption);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons) => MessageBox.Show(owner, text, caption, buttons);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(owner, text, caption, buttons, icon);
-        public static DialogResult Show(IWin32Window owner, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon, MessageBoxDefaultButton def) => MessageBox.Show(owner, text, caption, buttons, icon, def);
-        public static DialogResult Show(UserLookAndFeel lookAndFeel, string text, string caption, MessageBoxButtons buttons, MessageBoxIcon icon) => MessageBox.Show(text, caption, buttons, icon);
-    }
-
-    public class StyleController : Component
-    {
-        public StyleController() { }
-        public StyleController(IContainer c) { c?.Add(this); }
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public BorderStyles BorderStyle { get; set; }
     }
 
     public class SimpleButtonImageOptions
@@ -86,9 +38,6 @@ namespace DevExpress.XtraEditors
         public int ImageIndex { get; set; } = -1;
         public object ImageList { get; set; }
         public ImageLocation Location { get; set; }
-        public ImageAlignToText ImageToTextAlignment { get; set; }
-        public int ImageToTextIndent { get; set; }
-        public object SvgImage { get; set; }
         public Size SvgImageSize { get; set; }
     }
 
@@ -96,8 +45,6 @@ namespace DevExpress.XtraEditors
     {
         public SimpleButton() { }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
-        public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
@@ -106,7 +53,6 @@ namespace DevExpress.XtraEditors
         public ImageLocation ImageLocation { get; set; }
         public BorderStyles ButtonStyle { get; set; }
         public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
-        public bool AllowHtmlDraw { get; set; }
         public DefaultBoolean AllowGlyphSkinning { get; set; }
         public bool ShowFocusRectangle { get; set; }
         public SuperToolTip SuperTip { get; set; }
@@ -127,39 +73,16 @@ namespace DevExpress.XtraEditors
         public LabelControl() { AutoSize = true; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceHovered { get; } = new AppearanceObject();
-        public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
         public LabelAutoSizeMode AutoSizeMode { get => mode; set { mode = value; AutoSize = value != LabelAutoSizeMode.None; } }
         LabelAutoSizeMode mode;
-        public bool AllowHtmlString { get; set; }
-        public bool LineVisible { get; set; }
-        public LabelLineOrientation LineOrientation { get; set; }
         public Color LineColor { get; set; }
-        public ImageAlignToText ImageAlignToText { get; set; }
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public SuperToolTip SuperTip { get; set; }
         public string ToolTip { get; set; }
         public ToolTipController ToolTipController { get; set; }
         public new BorderStyles BorderStyle { get; set; }
-        public bool ShowLineShadow { get; set; }
-        public event EventHandler<HyperlinkClickEventArgs> HyperlinkClick;
     }
-    public class HyperlinkClickEventArgs : EventArgs { public string Link { get; set; } public string Text { get; set; } }
-
-    public class PanelControl : Panel, ISupportInitialize
-    {
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public new BorderStyles BorderStyle { get => bs; set { bs = value; base.BorderStyle = value == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None : System.Windows.Forms.BorderStyle.FixedSingle; } }
-        BorderStyles bs;
-        public bool AllowTouchScroll { get; set; }
-        public ContentImageOptions ContentImageOptions { get; } = new ContentImageOptions();
-        public Image ContentImage { get => BackgroundImage; set => BackgroundImage = value; }
-        public void BeginInit() { }
-        public void EndInit() { }
-    }
-    public class ContentImageOptions { public Image Image { get; set; } }
 
     public class GroupControl : GroupBox, ISupportInitialize
     {
@@ -167,12 +90,9 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public bool ShowCaption { get; set; } = true;
-        public Locations CaptionLocation { get; set; }
-        public ImageLocation CaptionImageLocation { get; set; }
         public new BorderStyles BorderStyle { get; set; }
         public GroupCaptionImageOptions CaptionImageOptions { get; } = new GroupCaptionImageOptions();
         public bool UseDisabledStatePainter { get; set; } = true;
-        public Image CaptionImage { get; set; }
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -180,7 +100,6 @@ namespace DevExpress.XtraEditors
 
     public class SplitContainerControl : SplitContainer
     {
-        public SplitContainerControl() { Orientation = Orientation.Horizontal; }
         public bool Horizontal { get => Orientation == Orientation.Vertical; set => Orientation = value ? Orientation.Vertical : Orientation.Horizontal; }
         public int SplitterPosition
         {
@@ -197,8 +116,6 @@ namespace DevExpress.XtraEditors
             get => Panel1Collapsed ? SplitPanelVisibility.Panel2 : Panel2Collapsed ? SplitPanelVisibility.Panel1 : SplitPanelVisibility.Both;
             set { Panel1Collapsed = value == SplitPanelVisibility.Panel2; Panel2Collapsed = value == SplitPanelVisibility.Panel1; }
         }
-        public bool Collapsed { get => Panel1Collapsed || Panel2Collapsed; set { if (value) Panel2Collapsed = true; else Panel1Collapsed = Panel2Collapsed = false; } }
-        public SplitFixedPanel CollapsePanel { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public bool ShowCaption { get; set; }
@@ -213,17 +130,20 @@ namespace DevExpress.XtraEditors
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
     }
 
-    public class ListBoxControl : ListBox
+    public class ListBoxControl : ListBox, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
-        public bool HotTrackItems { get; set; }
         public HighlightStyle HighlightedItemStyle { get; set; }
         public bool IncrementalSearch { get; set; }
     }
 
-    public class CheckedListBoxControl : CheckedListBox
+    public class CheckedListBoxControl : CheckedListBox, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public CheckedListBoxControl() { CheckOnClick = true; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
@@ -236,9 +156,7 @@ namespace DevExpress.XtraEditors
             ItemCheck += (s, e) => { if (e.Index < c.Count) c[e.Index].CheckState = e.NewValue; };
             return c;
         }
-        public List<object> CheckedValues() => Items.GetCheckedValues();
         public void CheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemChecked(i, true); }
-        public void UnCheckAll() { for (int i = 0; i < base.Items.Count; i++) SetItemChecked(i, false); }
     }
 
     // ---------------------------------------------------------------- value editors
@@ -287,15 +205,11 @@ namespace DevExpress.XtraEditors
         public override ContextMenuStrip ContextMenuStrip { get => base.ContextMenuStrip; set { base.ContextMenuStrip = value; if (Inner != null) Inner.ContextMenuStrip = value; } }
 
         public virtual object EditValue { get => editValue; set => SetEditValue(value, true); }
-        public object OldEditValue { get; private set; }
         internal void SetEditValue(object value, bool show)
         {
             if (Equals(editValue, value)) { if (show) Show(); return; }
-            var ch = new ChangingEventArgs(editValue, value);
-            OnEditValueChanging(ch);
-            if (ch.Cancel) { Show(); return; }
-            OldEditValue = editValue; editValue = ch.NewValue; IsModified = true;
-            if (show || !Equals(ch.NewValue, value)) Show();
+            editValue = value;
+            if (show) Show();
             OnEditValueChanged();
         }
         void Show() { showing = true; try { ShowValue(); } finally { showing = false; } }
@@ -304,42 +218,35 @@ namespace DevExpress.XtraEditors
         // The hosted control took a new value from the user.
         protected void UserChanged(object value) { if (!showing) SetEditValue(value, false); }
         protected bool Showing => showing;
-        protected virtual void OnEditValueChanging(ChangingEventArgs e) { EditValueChanging?.Invoke(this, e); props.RaiseEditValueChanging(this, e); }
-        protected virtual void OnEditValueChanged() { EditValueChanged?.Invoke(this, EventArgs.Empty); props.RaiseEditValueChanged(this, EventArgs.Empty); }
+        protected bool Loading => props.Loading;
+        protected virtual void OnEditValueChanged() { if (Loading) return; EditValueChanged?.Invoke(this, EventArgs.Empty); props.RaiseEditValueChanged(this, EventArgs.Empty); }
         public event EventHandler EditValueChanged;
-        public event ChangingEventHandler EditValueChanging;
         // Settings (Properties) changed: show them.
         bool applied;
         protected internal virtual void OnPropertiesChanged() { applied = true; if (Inner is TextBoxBase t) t.ReadOnly = props.ReadOnly; Show(); }
         protected override void OnCreateControl() { base.OnCreateControl(); if (!applied) OnPropertiesChanged(); }
         public virtual string DisplayText => props.GetDisplayText(editValue);
         public bool ReadOnly { get => props.ReadOnly; set => props.ReadOnly = value; }
-        public bool IsModified { get; set; }
         public bool EnterMoveNextControl { get; set; }
         public string ErrorText { get => errorText; set { errorText = value; ErrorTip.SetToolTip(this, value); } }
         string errorText;
         static readonly ToolTip ErrorTip = new ToolTip();
-        public Image ErrorImage { get; set; }
         public ErrorIconAlignment ErrorIconAlignment { get; set; }
         public string ToolTip { get; set; }
         public string ToolTipTitle { get; set; }
         public ToolTipIconType ToolTipIconType { get; set; }
         public SuperToolTip SuperTip { get; set; }
         public ToolTipController ToolTipController { get; set; }
-        public StyleController StyleController { get; set; }
         public object MenuManager { get; set; }
         public bool AutoSizeInLayoutControl { get; set; }
         public BorderStyles BorderStyle { get; set; }
         public DefaultBoolean AllowHtmlTextInToolTip { get; set; }
-        public bool InplaceType { get; set; }
-        public bool IsEditorActive => Focused;
-        public bool DoValidate() { var e = new CancelEventArgs(); OnValidating(e); if (!e.Cancel) OnValidated(EventArgs.Empty); return !e.Cancel; }
         public virtual void SelectAll() { if (Inner is TextBoxBase t) t.SelectAll(); else if (Inner is ComboBox c) c.SelectAll(); }
         public virtual void Reset() => EditValue = null;
         public void RefreshEditValue() => Show();
-        public void SendKey(object message, KeyPressEventArgs e) { }
         public void BeginInit() { }
         public void EndInit() => Show();
+        protected override void Dispose(bool disposing) { if (props.Owner == this) props.Owner = null; base.Dispose(disposing); }
         protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) props.RaiseKeyDown(this, e); }
         protected override void OnKeyUp(KeyEventArgs e) { base.OnKeyUp(e); props.RaiseKeyUp(this, e); }
         protected override void OnKeyPress(KeyPressEventArgs e) { base.OnKeyPress(e); if (!e.Handled) props.RaiseKeyPress(this, e); }
@@ -350,7 +257,6 @@ namespace DevExpress.XtraEditors
         protected override void OnEnter(EventArgs e) { base.OnEnter(e); props.RaiseEnter(this, e); }
         protected override void OnLeave(EventArgs e) { base.OnLeave(e); props.RaiseLeave(this, e); }
         protected override void OnValidating(CancelEventArgs e) { base.OnValidating(e); props.RaiseValidating(this, e); }
-        protected override void OnValidated(EventArgs e) { base.OnValidated(e); props.RaiseValidated(this, e); }
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
     }
 
@@ -368,23 +274,17 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemTextEdit();
         protected override Control CreateInner() => new TextBox();
         public new RepositoryItemTextEdit Properties => (RepositoryItemTextEdit)base.Properties;
-        public TextBoxBase MaskBox => Inner as TextBoxBase;
         protected TextBox Box => Inner as TextBox;
         public int SelectionStart { get => Box?.SelectionStart ?? 0; set { if (Box != null) Box.SelectionStart = value; } }
         public int SelectionLength { get => Box?.SelectionLength ?? 0; set { if (Box != null) Box.SelectionLength = value; } }
         public string SelectedText { get => Box?.SelectedText ?? ""; set { if (Box != null) Box.SelectedText = value; } }
         public void Select(int start, int length) => Box?.Select(start, length);
         public void DeselectAll() => Box?.DeselectAll();
-        public void Copy() => Box?.Copy();
-        public void Paste() => Box?.Paste();
-        public void Cut() => Box?.Cut();
-        public void Undo() => Box?.Undo();
-        public void ScrollToCaret() => Box?.ScrollToCaret();
         public HorzAlignment TextAlign { get; set; }
         protected override void ShowValue()
         {
             if (Box == null) return;
-            var v = Properties.RaiseFormat(EditValue);
+            var v = EditValue;
             Box.Text = Box.Focused && !(Properties.Mask.MaskType == MaskType.Numeric && RepositoryItemTextEdit.IsNumber(v)) ? Convert.ToString(v) : Properties.GetDisplayText(v);
         }
         protected internal override void OnPropertiesChanged()
@@ -395,7 +295,6 @@ namespace DevExpress.XtraEditors
                 Box.MaxLength = Properties.MaxLength > 0 ? Properties.MaxLength : m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask) ? m.EditMask.Replace("\\", "").Length : 32767;
                 Box.CharacterCasing = Properties.CharacterCasing;
                 Box.PasswordChar = Properties.PasswordChar;
-                Box.UseSystemPasswordChar = Properties.UseSystemPasswordChar;
             }
             base.OnPropertiesChanged();
         }
@@ -417,28 +316,38 @@ namespace DevExpress.XtraEditors
                 v = text.Trim() == "" ? null : decimal.TryParse(Latin(text), NumberStyles.Number | NumberStyles.AllowCurrencySymbol, CultureInfo.CurrentCulture, out var d) ? d : (object)text;
             else if (m.MaskType == MaskType.DateTime || m.MaskType == MaskType.DateTimeAdvancingCaret)
                 v = text.Trim() == "" ? null : DateTime.TryParseExact(text, m.EditMask, CultureInfo.CurrentCulture, DateTimeStyles.None, out var dt) || DateTime.TryParse(text, out dt) ? dt : (object)text;
-            return Properties.RaiseParse(v);
+            return v;
         }
+        // Numeric masks take digits and separators; a simple mask (e.g. 0000/00/00) fills its slots in place and puts in its literals.
         void MaskKey(TextBox b, KeyPressEventArgs e)
         {
             var m = Properties.Mask;
-            if (char.IsControl(e.KeyChar) || Properties.ReadOnly) return;
+            if (Properties.ReadOnly) return;
+            bool simple = m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask);
+            string mask = simple ? m.EditMask.Replace("\\", "") : "";
+            bool Slot(int i) => "09#L?&CAa".IndexOf(mask[i]) >= 0;
+            int pos = b.SelectionStart;
+            if (simple && e.KeyChar == '\b')
+            {
+                int p = Math.Min(pos, mask.Length) - 1;
+                while (p >= 0 && !Slot(p)) p--;
+                if (p >= 0 && p < b.TextLength) { b.Select(p, 1); b.SelectedText = "_"; b.SelectionStart = p; }
+                e.Handled = true;
+                return;
+            }
+            if (char.IsControl(e.KeyChar)) return;
             if (m.MaskType == MaskType.Numeric)
             {
                 var sep = CultureInfo.CurrentCulture.NumberFormat;
-                bool ok = char.IsDigit(e.KeyChar) || e.KeyChar == '-' || sep.NumberDecimalSeparator.IndexOf(e.KeyChar) >= 0 || sep.NumberGroupSeparator.IndexOf(e.KeyChar) >= 0;
-                e.Handled = !ok;
+                e.Handled = !(char.IsDigit(e.KeyChar) || e.KeyChar == '-' || sep.NumberDecimalSeparator.IndexOf(e.KeyChar) >= 0 || sep.NumberGroupSeparator.IndexOf(e.KeyChar) >= 0);
             }
-            else if (m.MaskType == MaskType.Simple && !string.IsNullOrEmpty(m.EditMask))
+            else if (simple)
             {
-                string mask = m.EditMask.Replace("\\", "");
-                int pos = b.SelectionStart;
-                if (pos >= mask.Length) { e.Handled = true; return; }
-                if ("09#L?&CAa".IndexOf(mask[pos]) < 0 && e.KeyChar == mask[pos]) return;
-                while (pos < mask.Length && "09#L?&CAa".IndexOf(mask[pos]) < 0) { b.SelectedText = mask[pos].ToString(); pos++; }
-                if (pos >= mask.Length) { e.Handled = true; return; }
-                char k = mask[pos];
-                e.Handled = (k == '0' || k == '9') && !char.IsDigit(e.KeyChar) || (k == 'L' || k == '?') && !char.IsLetter(e.KeyChar);
+                while (pos < mask.Length && !Slot(pos)) { if (pos >= b.TextLength) b.AppendText(mask[pos].ToString()); pos++; b.SelectionStart = pos; }
+                char k = pos < mask.Length ? mask[pos] : ' ';
+                bool ok = pos < mask.Length && ((k == '0' || k == '9' || k == '#') ? char.IsDigit(e.KeyChar) : (k == 'L' || k == '?') ? char.IsLetter(e.KeyChar) : true);
+                if (ok) b.Select(pos, pos < b.TextLength ? 1 : 0);
+                e.Handled = !ok;
             }
         }
     }
@@ -449,7 +358,7 @@ namespace DevExpress.XtraEditors
         public ButtonEdit() { }
         protected override RepositoryItem CreateProperties() => new RepositoryItemButtonEdit();
         public new RepositoryItemButtonEdit Properties => (RepositoryItemButtonEdit)base.Properties;
-        public event ButtonPressedEventHandler ButtonClick, ButtonPressed;
+        public event ButtonPressedEventHandler ButtonClick;
         protected internal override void OnPropertiesChanged()
         {
             foreach (var b in buttons) { Controls.Remove(b); b.Dispose(); }
@@ -457,8 +366,9 @@ namespace DevExpress.XtraEditors
             if (Properties.TextEditStyle != TextEditStyles.HideTextEditor)
                 foreach (var eb in Properties.Buttons.Where(x => x.Visible).Reverse())
                 {
-                    var b = new Button { Text = eb.Image == null ? eb.Glyph : "", Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 22, Padding = Padding.Empty, Dock = eb.IsLeft ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
-                    b.Click += (s, e) => PerformClick(eb);
+                    var b = new Button { Text = eb.Caption, Image = eb.Image, Width = eb.Width > 0 ? eb.Width : 22, Padding = Padding.Empty, Dock = eb.IsLeft != (RightToLeft == RightToLeft.Yes) ? DockStyle.Left : DockStyle.Right, Enabled = eb.Enabled, TabStop = false, Tag = eb };
+                    b.Click += (s, e) => OnClickButton(new ButtonPressedEventArgs(eb));
+                    if (eb.Image == null && string.IsNullOrEmpty(eb.Caption)) b.Paint += (s, e) => eb.Paint(e.Graphics, b.ClientRectangle, b.Enabled ? SystemColors.ControlText : SystemColors.GrayText);
                     Controls.Add(b); buttons.Add(b);
                 }
             if (Inner != null) { Inner.SendToBack(); Inner.BringToFront(); }
@@ -466,14 +376,7 @@ namespace DevExpress.XtraEditors
             base.OnPropertiesChanged();
             if (Box != null && Properties.TextEditStyle == TextEditStyles.DisableTextEditor) Box.ReadOnly = true;
         }
-        public void PerformClick(EditorButton button)
-        {
-            if (Properties.ReadOnly && !(this is PopupBaseEdit)) { }
-            var e = new ButtonPressedEventArgs(button);
-            OnButtonPressed(e);
-            OnClickButton(e);
-        }
-        protected virtual void OnButtonPressed(ButtonPressedEventArgs e) { ButtonPressed?.Invoke(this, e); Properties.RaiseButtonPressed(this, e); }
+        protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); if (Inner is TextBox) OnPropertiesChanged(); }
         protected virtual void OnClickButton(ButtonPressedEventArgs e) { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); }
     }
 
@@ -482,16 +385,15 @@ namespace DevExpress.XtraEditors
         ToolStripDropDown drop;
         protected override RepositoryItem CreateProperties() => new RepositoryItemPopupBase();
         public new RepositoryItemPopupBase Properties => (RepositoryItemPopupBase)base.Properties;
-        public event CancelEventHandler QueryPopUp, QueryCloseUp;
+        public event CancelEventHandler QueryPopUp;
         public event EventHandler Popup;
         public event CloseUpEventHandler CloseUp;
         public event ClosedEventHandler Closed;
-        public bool IsPopupOpen => drop != null && drop.Visible;
         protected override void OnClickButton(ButtonPressedEventArgs e)
         {
             base.OnClickButton(e);
             var k = e.Button.Kind;
-            if (k == ButtonPredefines.Combo || k == ButtonPredefines.DropDown || k == ButtonPredefines.Down) { if (IsPopupOpen) ClosePopup(); else ShowPopup(); }
+            if (k == ButtonPredefines.Combo || k == ButtonPredefines.DropDown || k == ButtonPredefines.Down) { if (drop != null) ClosePopup(); else ShowPopup(); }
         }
         // The control the drop-down shows; null when this editor has none.
         protected virtual Control CreatePopupControl() => null;
@@ -505,7 +407,9 @@ namespace DevExpress.XtraEditors
             var c = CreatePopupControl();
             if (c == null) return;
             drop = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
-            var host = new ToolStripControlHost(c) { AutoSize = false, Size = c.Size, Margin = Padding.Empty, Padding = Padding.Empty };
+            var fs = Properties.PopupFormSize;
+            var size = new Size(Math.Max(Math.Max(c.Width, c.MinimumSize.Width), Math.Max(fs.Width, Width)), Math.Max(Math.Max(c.Height, c.MinimumSize.Height), Math.Max(fs.Height, 60)));
+            var host = new ToolStripControlHost(c) { AutoSize = false, Size = size, Margin = Padding.Empty, Padding = Padding.Empty };
             drop.Items.Add(host);
             drop.Closed += (s, e) => FinishPopup(c, e.CloseReason != ToolStripDropDownCloseReason.Keyboard);
             Popup?.Invoke(this, EventArgs.Empty); Properties.RaisePopup(this);
@@ -523,7 +427,6 @@ namespace DevExpress.XtraEditors
             d?.Dispose();
         }
         public virtual void ClosePopup() => drop?.Close(ToolStripDropDownCloseReason.CloseCalled);
-        public void CancelPopup() => drop?.Close(ToolStripDropDownCloseReason.Keyboard);
     }
 
     // Editors whose hosted control is a ComboBox (item list or data source rows).
@@ -538,10 +441,10 @@ namespace DevExpress.XtraEditors
         }
         protected override Control CreateInner() => new ComboBox { DropDownStyle = ComboBoxStyle.DropDown, IntegralHeight = false };
         public event EventHandler SelectedIndexChanged, SelectedValueChanged;
-        protected virtual void OnSelectedIndexChanged() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); (base.Properties as RepositoryItemComboBox)?.RaiseSelectedIndexChanged(this); }
+        protected virtual void OnSelectedIndexChanged() { if (Loading) return; SelectedIndexChanged?.Invoke(this, EventArgs.Empty); SelectedValueChanged?.Invoke(this, EventArgs.Empty); (base.Properties as RepositoryItemComboBox)?.RaiseSelectedIndexChanged(this); }
         protected virtual IList ItemSource => new object[0];
         protected virtual object ItemValue(int index) => index >= 0 && index < ItemSource.Count ? ValueOf(ItemSource[index]) : (Combo.DropDownStyle == ComboBoxStyle.DropDown ? Combo.Text : null);
-        protected virtual object ValueOf(object item) => item is ImageComboBoxItem i ? i.Value : item;
+        protected virtual object ValueOf(object item) => item;
         protected virtual int IndexOfValue(object value) { var l = ItemSource; for (int i = 0; i < l.Count; i++) if (ValueCompare.Same(ValueOf(l[i]), value)) return i; return -1; }
         protected virtual void FillItems() { Combo.Items.Clear(); foreach (var i in ItemSource) Combo.Items.Add(i); }
         protected virtual ComboBoxStyle ComboStyle => Properties.TextEditStyle == TextEditStyles.Standard ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList;
@@ -583,13 +486,6 @@ namespace DevExpress.XtraEditors
         protected override IList ItemSource => Properties.Items;
     }
 
-    public class ImageComboBoxEdit : ComboBoxEdit
-    {
-        protected override RepositoryItem CreateProperties() => new RepositoryItemImageComboBox();
-        public new RepositoryItemImageComboBox Properties => (RepositoryItemImageComboBox)base.Properties;
-        protected override ComboBoxStyle ComboStyle => ComboBoxStyle.DropDownList;
-    }
-
     public class LookUpEditBase : ListEditBase
     {
         IList rows = new object[0];
@@ -607,9 +503,7 @@ namespace DevExpress.XtraEditors
         }
         protected override void ShowValue() { int i = IndexOfValue(EditValue); if (Combo.SelectedIndex != i) Combo.SelectedIndex = i; }
         public object GetSelectedDataRow() => Combo.SelectedIndex >= 0 && Combo.SelectedIndex < rows.Count ? rows[Combo.SelectedIndex] : null;
-        public object GetColumnValue(string fieldName) => RepositoryItemLookUpEditBase.Field(GetSelectedDataRow(), fieldName);
         public int ItemIndex { get => SelectedIndex; set => SelectedIndex = value; }
-        public object GetDataSourceRowByKeyValue(object key) => Properties.GetDataSourceRowByKeyValue(key);
     }
 
     public class LookUpEdit : LookUpEditBase
@@ -640,15 +534,21 @@ namespace DevExpress.XtraEditors
         {
             var p = Properties;
             var list = new CheckedListBox { CheckOnClick = true, IntegralHeight = false, Width = Math.Max(Width, 150), RightToLeft = RightToLeft };
-            bool all = p.SelectAllItemVisible && p.Items.Count > 0;
-            if (all) list.Items.Add(p.SelectAllItemCaption, p.Items.All(i => i.CheckState == CheckState.Checked));
-            foreach (var i in p.Items) list.Items.Add(i, i.CheckState == CheckState.Checked);
+            int off = p.SelectAllItemVisible && p.Items.Count > 0 ? 1 : 0;
+            var state = new bool[p.Items.Count];
+            for (int k = 0; k < state.Length; k++) state[k] = p.Items[k].CheckState == CheckState.Checked;
+            if (off == 1) list.Items.Add(p.SelectAllItemCaption, state.All(x => x));
+            for (int k = 0; k < state.Length; k++) list.Items.Add(p.Items[k], state[k]);
             list.Height = Math.Min(list.Items.Count, Math.Max(p.DropDownRows, 7)) * list.ItemHeight + 8;
+            list.Tag = state;
             bool busy = false;
             list.ItemCheck += (s, e) =>
             {
-                if (busy) return; busy = true;
-                if (all && e.Index == 0) for (int k = 1; k < list.Items.Count; k++) list.SetItemChecked(k, e.NewValue == CheckState.Checked);
+                bool on = e.NewValue == CheckState.Checked;
+                if (e.Index >= off) state[e.Index - off] = on;
+                if (busy || off == 0 || e.Index != 0) return;
+                busy = true;
+                for (int k = 1; k < list.Items.Count; k++) list.SetItemChecked(k, on);
                 busy = false;
             };
             return list;
@@ -656,9 +556,8 @@ namespace DevExpress.XtraEditors
         public event QueryResultValueEventHandler QueryResultValue;
         protected override object PopupValue(Control popup)
         {
-            var list = (CheckedListBox)popup;
-            int off = list.Items.Count > Properties.Items.Count ? 1 : 0;
-            for (int k = 0; k < Properties.Items.Count; k++) Properties.Items[k].CheckState = list.GetItemCheckState(k + off);
+            var state = (bool[])popup.Tag;
+            for (int k = 0; k < state.Length && k < Properties.Items.Count; k++) Properties.Items[k].Checked = state[k];
             var a = new QueryResultValueEventArgs { Value = Properties.JoinChecked(false) };
             QueryResultValue?.Invoke(this, a);
             return a.Value;
@@ -670,10 +569,7 @@ namespace DevExpress.XtraEditors
             if (Box != null) Box.Text = Properties.JoinChecked(true);
         }
         public void SetEditValue(object value) => EditValue = value;
-        public void CheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Checked; RefreshChecked(); }
-        public void UnCheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Unchecked; RefreshChecked(); }
-        public void RefreshChecked() => EditValue = Properties.JoinChecked(false);
-        public object GetCheckedItems() => Properties.JoinChecked(false);
+        public void CheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Checked; EditValue = Properties.JoinChecked(false); }
         protected internal override void OnPropertiesChanged() { base.OnPropertiesChanged(); if (Box != null) Box.ReadOnly = true; }
     }
 
@@ -682,7 +578,6 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemPopupContainerEdit();
         public new RepositoryItemPopupContainerEdit Properties => (RepositoryItemPopupContainerEdit)base.Properties;
         public event QueryResultValueEventHandler QueryResultValue;
-        public event QueryDisplayTextEventHandler QueryDisplayText;
         Control oldParent;
         protected override Control CreatePopupControl()
         {
@@ -702,9 +597,7 @@ namespace DevExpress.XtraEditors
         }
         protected override void ShowValue()
         {
-            var t = Properties.GetDisplayText(EditValue);
-            var a = new QueryDisplayTextEventArgs(EditValue, t); QueryDisplayText?.Invoke(this, a);
-            if (Box != null) Box.Text = Properties.RaiseQueryDisplayText(this, EditValue, a.DisplayText);
+            if (Box != null) Box.Text = Properties.GetDisplayText(EditValue);
         }
     }
 
@@ -730,14 +623,6 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemCalcEdit();
         public new RepositoryItemCalcEdit Properties => (RepositoryItemCalcEdit)base.Properties;
         public decimal Value { get => EditValue == null || EditValue is DBNull ? 0 : Convert.ToDecimal(EditValue); set => EditValue = value; }
-    }
-
-    public class SpinEdit : ButtonEdit
-    {
-        public SpinEdit() { Properties.Mask.MaskType = MaskType.Numeric; }
-        protected override RepositoryItem CreateProperties() => new RepositoryItemSpinEdit();
-        public new RepositoryItemSpinEdit Properties => (RepositoryItemSpinEdit)base.Properties;
-        public decimal Value { get => EditValue == null || EditValue is DBNull || !decimal.TryParse(Convert.ToString(EditValue), out var d) ? 0 : d; set => EditValue = value; }
     }
 
     public class MemoEdit : TextEdit
@@ -778,16 +663,15 @@ namespace DevExpress.XtraEditors
         {
             base.OnEditValueChanged();
             var st = CheckState;
-            if (st != last) { last = st; OnCheckedChanged(); }
+            if (st != last) { last = st; if (!Loading) OnCheckedChanged(); }
         }
         protected internal override void OnPropertiesChanged()
         {
-            Check.Text = Properties.Caption; Check.ThreeState = Properties.AllowGrayed; Check.AutoCheck = !Properties.ReadOnly;
+            Check.Text = Properties.Caption; Check.AutoCheck = !Properties.ReadOnly;
             Check.Appearance = Properties.CheckStyle == CheckStyles.Radio ? Appearance.Normal : Appearance.Normal;
             base.OnPropertiesChanged();
         }
         public override string Text { get => Properties.Caption; set => Properties.Caption = value; }
-        public void Toggle() => Checked = !Checked;
     }
 
     public class ToggleSwitch : CheckEdit
@@ -829,7 +713,8 @@ namespace DevExpress.XtraEditors
         void Arrange()
         {
             int n = radios.Count; if (n == 0) return;
-            int cols = Properties.Columns > 0 ? Properties.Columns : (Properties.ItemsLayout == RadioGroupItemsLayout.Flow ? n : n);
+            var cs = Inner.ClientSize;
+            int cols = Properties.Columns > 0 ? Properties.Columns : cs.Height >= n * 20 && cs.Width < n * 80 ? 1 : n;
             int rowsCount = (n + cols - 1) / cols;
             int w = Math.Max(1, (Inner.ClientSize.Width - 4) / cols), h = Math.Max(18, (Inner.ClientSize.Height - 4) / rowsCount);
             bool rtl = RightToLeft == RightToLeft.Yes;
@@ -840,7 +725,7 @@ namespace DevExpress.XtraEditors
                 radios[i].SetBounds(x, 2 + row * h, w, Math.Min(h, 24));
             }
         }
-        void RaiseSelected() { SelectedIndexChanged?.Invoke(this, EventArgs.Empty); Properties.RaiseSelectedIndexChanged(this); }
+        void RaiseSelected() { if (Loading) return; SelectedIndexChanged?.Invoke(this, EventArgs.Empty); Properties.RaiseSelectedIndexChanged(this); }
         protected override void ShowValue()
         {
             int i = Properties.Items.GetItemIndexByValue(EditValue);
@@ -875,24 +760,23 @@ namespace DevExpress.XtraEditors
             Picture.SizeMode = m == PictureSizeMode.Clip ? PictureBoxSizeMode.Normal : m == PictureSizeMode.Stretch ? PictureBoxSizeMode.StretchImage : PictureBoxSizeMode.Zoom;
             base.OnPropertiesChanged();
         }
-        public void LoadImage() { using (var d = new OpenFileDialog()) if (d.ShowDialog() == DialogResult.OK) EditValue = System.IO.File.ReadAllBytes(d.FileName); }
     }
 }
 
 namespace DevExpress.XtraEditors.DXErrorProvider
 {
     public enum ErrorType { None, Default, Information, Warning, Critical, User1, User2, User3, User4, User5, User6, User7, User8, User9 }
-    public class DXErrorProvider : Component
+    public class DXErrorProvider : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly ErrorProvider provider = new ErrorProvider();
         public DXErrorProvider() { }
         public DXErrorProvider(IContainer c) { c?.Add(this); }
         public ContainerControl ContainerControl { get => provider.ContainerControl; set => provider.ContainerControl = value; }
         public void SetError(Control c, string text) => provider.SetError(c, text);
         public void SetError(Control c, string text, ErrorType type) => provider.SetError(c, text);
-        public string GetError(Control c) => provider.GetError(c);
         public void ClearErrors() => provider.Clear();
-        public bool HasErrors { get; private set; }
     }
 }
 
