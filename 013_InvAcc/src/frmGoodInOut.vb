@@ -257,6 +257,14 @@ Partial Public Class frmGoodInOut
         Next
     End Sub
 
+    Private Sub dcmInvCode_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dcmInvCode.TextChanged
+        If dcmInvCode.SelectedIndex <> -1 Then txtInvCode.Text = CStr(dcmInvCode.SelectedValue)
+    End Sub
+
+    Private Sub mseBoxes_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles mseRDNo.Enter, mseFinancYear.Enter, mseStrDate.Enter
+        CType(sender, MaskedTextBox).SelectAll()
+    End Sub
+
     Private Sub DisplayError()
         JMPUB.Message.Msg(Err.Description, MsgBoxStyle.OkOnly)
     End Sub
