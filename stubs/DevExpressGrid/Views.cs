@@ -43,8 +43,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public event KeyPressEventHandler KeyPress;
         public event MouseEventHandler MouseDown, MouseUp, MouseMove, MouseWheel;
         public event PrintInitializeEventHandler PrintInitialize;
-        internal void RaiseClick() => Click?.Invoke(this, EventArgs.Empty);
-        internal void RaiseDoubleClick() => DoubleClick?.Invoke(this, EventArgs.Empty);
+        internal void RaiseClick(MouseEventArgs e) => Click?.Invoke(this, e);
+        internal void RaiseDoubleClick(MouseEventArgs e) => DoubleClick?.Invoke(this, e);
         internal void RaiseKeyDown(KeyEventArgs e) => KeyDown?.Invoke(this, e);
         internal void RaiseKeyUp(KeyEventArgs e) => KeyUp?.Invoke(this, e);
         internal void RaiseKeyPress(KeyPressEventArgs e) => KeyPress?.Invoke(this, e);
@@ -176,10 +176,17 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (busy) return;
             if (e.ListChangedType == ListChangedType.PropertyDescriptorAdded || e.ListChangedType == ListChangedType.PropertyDescriptorDeleted || e.ListChangedType == ListChangedType.PropertyDescriptorChanged) props = null;
-            dirty = true;
+            dirty = true; Schedule();
+        }
+        // column changes and outside data changes show once the current work is done
+        internal void ColumnsChanged() { columnsSig = null; dirty = true; Schedule(); }
+        void Schedule()
+        {
             var g = GridControl;
             if (g != null && g.IsHandleCreated && !scheduled && updating == 0) { scheduled = true; g.BeginInvoke((Action)(() => { scheduled = false; EnsureRows(); })); }
         }
+        public override void BeginInit() => updating++;
+        public override void EndInit() { updating = Math.Max(0, updating - 1); RefreshData(); }
         IList ResolveList()
         {
             var ds = GridControl?.DataSource; if (ds == null) return null;
@@ -203,7 +210,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         void BuildRows()
         {
-            rows = new List<int>();
+            rows = new List<int>(); sumDirty = true;
             if (list == null) return;
             var newItem = newIndex >= 0 && newIndex < list.Count ? list[newIndex] : null;
             Func<int, bool> pass = BuildFilter();
@@ -380,7 +387,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 }
             }
             finally { busy = false; }
-            modifiedRow = h == GridControl.NewItemRowHandle ? FocusedRowHandle : h;
+            modifiedRow = h == GridControl.NewItemRowHandle ? FocusedRowHandle : h; sumDirty = true;
             CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(h, c, value));
             SyncRow(h);
         }
@@ -522,8 +529,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public override void RefreshData() { if (updating > 0) return; dirty = true; EnsureRows(); }
         public void RefreshRow(int h) => SyncRow(h);
         public override void LayoutChanged() { columnsSig = null; RefreshData(); base.LayoutChanged(); }
-        public void UpdateSummary() => SyncFooter();
-        public void UpdateTotalSummary() => SyncFooter();
+        public void UpdateSummary() { sumDirty = true; SyncFooter(); }
+        public void UpdateTotalSummary() => UpdateSummary();
         public void UpdateGroupSummary() { }
         public void ForceInitialize() => EnsureRows();
         public void SetDataSourceAsync(object ds) { if (GridControl != null) GridControl.DataSource = ds; }
@@ -644,7 +651,7 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 if (t.IsCurrentCellInEditMode) t.CancelEdit();
                 var vis = VisibleColumnsInOrder();
-                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + c.Width + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name));
+                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name));
                 if (sig != columnsSig)
                 {
                     columnsSig = sig; shownCols = vis;
@@ -653,11 +660,12 @@ namespace DevExpress.XtraGrid.Views.Base
                     {
                         DataGridViewColumn dc = ColumnType(c) == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
                         dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c); dc.SortMode = DataGridViewColumnSortMode.Programmatic;
-                        if (c.Width > 0) dc.Width = c.Width;
+                        if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
                         t.Columns.Add(dc);
                     }
                 }
+                t.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
                 t.Rows.Clear();
                 if (t.Columns.Count > 0 && rows.Count > 0)
                 {
@@ -669,6 +677,8 @@ namespace DevExpress.XtraGrid.Views.Base
                 t.RowHeadersVisible = !(this is Views.Grid.GridView gv) || gv.OptionsView.ShowIndicator;
                 t.ColumnHeadersVisible = !(this is Views.Grid.GridView gv2) || gv2.OptionsView.ShowColumnHeaders;
                 t.MultiSelect = OptionsSelection.MultiSelect;
+                var full = !OptionsBehavior.Editable || OptionsSelection.MultiSelect && OptionsSelection.MultiSelectMode != Views.Grid.GridMultiSelectMode.CellSelect;
+                t.SelectionMode = full ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.RowHeaderSelect;
                 GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || findText.Length > 0;
             }
             finally { showing = false; }
@@ -693,16 +703,32 @@ namespace DevExpress.XtraGrid.Views.Base
             if (h == GridControl.NewItemRowHandle) h = focused;
             if (h < 0 || h >= t.Rows.Count || h >= rows.Count) return;
             showing = true; try { FillRow(t.Rows[h], h); } finally { showing = false; }
-            SyncFooter();
+            if (!footerScheduled && GridControl.IsHandleCreated) { footerScheduled = true; GridControl.BeginInvoke((Action)(() => { footerScheduled = false; SyncFooter(); })); }
+        }
+        // totals are computed when read after a change; plain ones first, so custom ones can use them
+        bool sumDirty = true, summing, footerScheduled;
+        internal void EnsureSummaries()
+        {
+            EnsureRows();
+            if (!sumDirty || summing) return;
+            summing = true;
+            try
+            {
+                var handles = Enumerable.Range(0, rows.Count).ToList();
+                var items = Columns.SelectMany(c => c.Summary).OrderBy(s => s.SummaryType == SummaryItemType.Custom ? 1 : 0).ToList();
+                foreach (var s in items) s.SummaryValue = s.Calculate(this, handles, true);
+                sumDirty = false;
+            }
+            finally { summing = false; }
         }
         internal void SyncFooter()
         {
-            var vis = VisibleColumnsInOrder(); var handles = Enumerable.Range(0, RowCount).ToList();
-            foreach (var c in Columns) foreach (var s in c.Summary) { s.SummaryValue = s.Calculate(this, handles, true); if (s is GridColumnSummaryItem cs) cs.Column = c; }
+            var vis = VisibleColumnsInOrder();
             var g = GridControl; var t = Shown;
             if (g == null || t == null) return;
             bool show = this is Views.Grid.GridView gv && gv.OptionsView.ShowFooter;
             g.Footer.Visible = show; if (!show) return;
+            EnsureSummaries();
             var f = g.Footer;
             if (f.Columns.Count != vis.Count) { f.Columns.Clear(); foreach (var c in vis) f.Columns.Add(c.FieldName, ""); }
             for (int k = 0; k < vis.Count && k < t.Columns.Count; k++) f.Columns[k].Width = t.Columns[k].Width;
@@ -736,6 +762,7 @@ namespace DevExpress.XtraGrid.Views.Base
         }
         internal bool UiBeginEdit(int r, int k)
         {
+            if (k >= shownCols.Count || CellReadOnly(shownCols[k])) return false;
             var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e);
             if (e.Cancel || ShowInplace(r, k)) return false;
             var t = Shown; var c = k < shownCols.Count ? shownCols[k] : null;

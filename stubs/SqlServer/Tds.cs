@@ -396,7 +396,6 @@ class TdsSession
             Dictionary<string, object> outs; int? status;
             try { outs = Eng.RunRpc(name, ps, o, out status); }
             catch (CancelledException) { w.Ms.SetLength(0); w.Done(0xFD, 0x20, 0); return; }
-            o.Flush();
             if (status != null) { w.U8(0x79); w.I32(status.Value); }
             for (int i = 0; i < ps.Count; i++)
             {
@@ -470,6 +469,8 @@ class TdsSession
                     r.U8(); c.Type = CT.Decimal; c.Prec = (byte)r.U8(); c.Scale = (byte)r.U8();
                     int n = r.U8(); if (n == 0) break;
                     int sign = r.U8(); var mag = new System.Numerics.BigInteger(r.Bytes(n - 1).Concat(new byte[] { 0 }).ToArray());
+                    var q = System.Numerics.BigInteger.DivRem(mag, System.Numerics.BigInteger.Pow(10, c.Scale), out var rem);
+                    if (rem.IsZero && q < long.MaxValue) { v = sign == 0 ? -(long)q : (long)q; break; }
                     var dv = (double)mag / Math.Pow(10, c.Scale); v = sign == 0 ? -dv : dv; break;
                 }
             case 0x28: { c.Type = CT.DateTime; int n = r.U8(); if (n == 3) v = Conv.DateStr(new DateTime(1, 1, 1).AddDays(r.U8() | (r.U8() << 8) | (r.U8() << 16))); break; }
@@ -521,7 +522,7 @@ class TdsSession
     static object Money(TdsReader r, int n)
     {
         long l = n == 4 ? (int)r.U32() : ((long)(int)r.U32() << 32) | r.U32();
-        return l / 10000.0;
+        return l % 10000 == 0 ? (object)(l / 10000) : l / 10000.0;
     }
     static object DateTimeVal(TdsReader r, int n)
     {
@@ -591,7 +592,6 @@ class Output
     }
     public void TranEvent(int type) { if (sess == null) return; if (type == 8) sess.BeganTran(w); else sess.EndedTran(w, type); }
     public void EnvDb(string db) => w.EnvChange(1, db, "");
-    public void Flush() { }
     public void Finish(bool proc) => w.Done(proc ? 0xFE : 0xFD, error ? 2 : 0, 0);
 }
 

@@ -123,6 +123,7 @@ class Translated
     public string Into;
     public HashSet<string> Vars = new(StringComparer.OrdinalIgnoreCase);
     public Dictionary<int, string> Hints = new(), Weak = new();
+    public HashSet<string> Sources = new(StringComparer.OrdinalIgnoreCase);
     public bool Star;
 }
 
@@ -134,7 +135,7 @@ class Translator
 
     static readonly HashSet<string> Keywords = new(StringComparer.OrdinalIgnoreCase) {
         "SELECT","FROM","WHERE","AND","OR","NOT","ON","AS","JOIN","INNER","LEFT","RIGHT","FULL","OUTER","CROSS","WHEN","THEN","ELSE","END","CASE",
-        "IN","IS","LIKE","BETWEEN","ORDER","GROUP","BY","HAVING","SET","VALUES","INTO","UNION","ALL","DISTINCT","ASC","DESC","LIMIT","INSERT","UPDATE",
+        "IN","IS","LIKE","BETWEEN","ORDER","GROUP","BY","HAVING","SET","VALUES","INTO","UNION","ALL","DISTINCT","ASC","DESC","INSERT","UPDATE",
         "DELETE","EXISTS","TOP","WITH","OVER","PARTITION","ESCAPE","EXCEPT","INTERSECT","RETURN","DEFAULT","PRIMARY","KEY","REFERENCES","CHECK","UNIQUE",
         "CONSTRAINT","FOREIGN","CREATE","TABLE","VIEW","INDEX","DROP","ALTER","ADD","COLUMN","ROWS","RANGE","UNBOUNDED","PRECEDING","FOLLOWING","CURRENT","ROW","COLLATE","OFFSET","FETCH","NEXT","ONLY","PERCENT","TIES" };
     static readonly HashSet<string> Hints = new(StringComparer.OrdinalIgnoreCase) { "NOLOCK", "ROWLOCK", "UPDLOCK", "HOLDLOCK", "READPAST", "TABLOCK", "TABLOCKX", "READUNCOMMITTED", "READCOMMITTED", "XLOCK", "PAGLOCK", "NOWAIT", "SERIALIZABLE", "REPEATABLEREAD", "INDEX", "NOEXPAND", "FORCESEEK" };
@@ -240,6 +241,7 @@ class Translator
                     if (t.Is("INTO") && top && next != null) { cur.Into = NameText(next.T); i++; continue; }
                 }
                 if (t.Is("CURRENT_TIMESTAMP")) { pieces.Add(("tsql_getdate()", 0)); continue; }
+                if (t.Is("APPLY") && i > 0 && !ns[i - 1].Group && ns[i - 1].T.Is("CROSS")) { pieces.Add(("JOIN", 3)); continue; }
             }
             if (t.IsOp(",") && inList)
             {
@@ -258,9 +260,14 @@ class Translator
             if (inList && t.K == K.Op) itemOps++;
             switch (t.K)
             {
-                case K.Word: pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
+                case K.Word:
+                    if (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("FROM") || ns[i - 1].T.Is("JOIN"))) cur.Sources.Add(t.V);
+                    if (t.Is("sysdatabases")) { eng.Databases(); pieces.Add(("temp.\"sys_databases\"", 0)); break; }
+                    pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
                 case K.QId: pieces.Add((Quote(t.V), 0)); break;
-                case K.Name: pieces.Add((NameSql(t), 0)); break;
+                case K.Name:
+                    if (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("FROM") || ns[i - 1].T.Is("JOIN"))) cur.Sources.Add(t.Last);
+                    pieces.Add((NameSql(t), 0)); break;
                 case K.Str:
                     bool asAlias = i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && ns[i - 1].T.Is("AS");
                     pieces.Add(("'" + t.V.Replace("'", "''") + "'" + (asAlias ? "" : " COLLATE TSQL"), 0)); break;
@@ -317,7 +324,8 @@ class Translator
     }
 
     public static string Quote(string s) => "\"" + s.Replace("\"", "\"\"") + "\"";
-    static string Ident(string v) => v.Contains('#') || v.Contains('$') ? Quote(v) : v;
+    static readonly HashSet<string> SqliteReserved = new(StringComparer.OrdinalIgnoreCase) { "LIMIT", "NOTNULL", "ISNULL", "AUTOINCREMENT", "DEFERRABLE", "TO", "USING", "RETURNING", "NOTHING", "GLOB", "REGEXP", "MATCH" };
+    static string Ident(string v) => v.Contains('#') || v.Contains('$') || SqliteReserved.Contains(v) ? Quote(v) : v;
 
     string VarSql(string v)
     {
@@ -339,7 +347,7 @@ class Translator
     {
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
-        if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
+        if ((parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) || parts[^1].Equals("sysdatabases", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
         if (parts.Count >= 2 && parts[0].Equals("tempdb", StringComparison.OrdinalIgnoreCase) && parts[^1].ToLowerInvariant() is "sysobjects" or "objects" or "tables") return "\"tempdb_sysobjects\"";
         if (parts.Count == 3 && (parts[1].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[1].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) parts.RemoveAt(0);
         if (parts.Count == 3 && parts[0] != "" && parts[1] == "" && parts[2].StartsWith("sp_")) parts.RemoveAt(0);
@@ -397,18 +405,26 @@ class Translator
             weak = lt.K == K.Str ? "nvarchar" : lt.K == K.Num ? (lt.V.Contains('.') ? "float" : "int") : null;
         switch (fn.ToLowerInvariant())
         {
+            case "string_split": return Quote(eng.Split(args.Select(a => Emit(a, false)).ToList(), cur));
             case "update": return $"tsql_updated('{TypeText(kids)}')";
-            case "cast":
+            case "cast": case "try_cast":
                 {
                     int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS"));
                     if (at < 0) break;
                     cast = TypeText(kids.Skip(at + 1).ToList());
-                    return $"tsql_convert('{TypeText(kids.Skip(at + 1).ToList())}', {Emit(kids.Take(at).ToList(), false)})";
+                    return $"tsql_{(fn.Length > 4 ? "try_" : "")}convert('{cast}', {Emit(kids.Take(at).ToList(), false)})";
                 }
-            case "convert":
+            case "parse": case "try_parse":
+                {
+                    int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS")), us = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("USING"));
+                    if (at < 0) break;
+                    cast = TypeText(kids.Skip(at + 1).Take((us < 0 ? kids.Count : us) - at - 1).ToList());
+                    return $"tsql_parse('{cast}', {Emit(kids.Take(at).ToList(), false)}, {(us < 0 ? "NULL" : Emit(kids.Skip(us + 1).ToList(), false))}, {(fn.Length > 5 ? 1 : 0)})";
+                }
+            case "convert": case "try_convert":
                 if (args.Count < 2) break;
                 cast = TypeText(args[0]);
-                return $"tsql_convert('{TypeText(args[0])}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
+                return $"tsql_{(fn.Length > 7 ? "try_" : "")}convert('{cast}', {Emit(args[1], false)}" + (args.Count > 2 ? ", " + Emit(args[2], false) : "") + ")";
             case "dateadd": case "datediff": case "datepart": case "datename":
                 if (args.Count < 2) break;
                 return $"tsql_{fn.ToLowerInvariant()}('{TypeText(args[0]).ToLowerInvariant()}'" + string.Concat(args.Skip(1).Select(a => ", " + Emit(a, false))) + ")";
