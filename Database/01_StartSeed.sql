@@ -22,7 +22,7 @@ GO
 INSERT INTO Z_Config (CompanyName, CompanyShareType, Version, majorVersion, MaxReqActDays, TabletLogicalAmountDateCount, InvMaxSerialCheck, AutoDocChap, InvStockFlag)
 VALUES (N'شركت نمونه', N'سهامي خاص', N'1.0', 0, 30, 0, 0, 0, 0)
 GO
-INSERT INTO A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) VALUES (N'1405', 0, 0, 0, 14050101, 14051229, 1405, 0)
+INSERT INTO A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) VALUES (N'1405', 0, 0, 0, 20090, 20454, 1405, 0)
 GO
 INSERT INTO I_InvClass (invClassCode, invClassName) VALUES (1, N'انبار')
 INSERT INTO I_InvClass (invClassCode, invClassName) VALUES (2, N'شعبه')

@@ -1,10 +1,12 @@
-' DateConvert: Persian (solar hijri) dates between the text form "yyyy/mm/dd" and the number yyyymmdd.
+' DateConvert: Persian (solar hijri) dates between the text form "yyyy/mm/dd" and the day number the database keeps
+' (1350/01/01 is day 1, so 1381/06/03 = 2002/08/25 is day 11481, as the parts' SQL counts: datediff(day, '2002/08/25', d) + 11481).
 Imports System.Globalization
 
 Public Module DateConvert
     Private ReadOnly PC As New PersianCalendar
+    Private ReadOnly DayOne As New Date(1971, 3, 21)
 
-    ' Text date to yyyymmdd ("1403/12/30" -> 14031230); -1 when it is no valid Persian date.
+    ' Text date to its day number ("1381/06/03" -> 11481); -1 when it is no valid Persian date.
     Public Function DtoN(ByVal DateText As Object) As Integer
         Dim S As String = Digits(If(IsNothing(DateText) OrElse IsDBNull(DateText), "", DateText.ToString)).Trim
         Dim Y, M, D As Integer
@@ -19,15 +21,15 @@ Public Module DateConvert
         If Y < 100 Then Y += 1300
         If Y < 1 Or Y > 9377 Or M < 1 Or M > 12 Or D < 1 Then Return -1
         If D > PC.GetDaysInMonth(Y, M) Then Return -1
-        Return Y * 10000 + M * 100 + D
+        Return CInt((PC.ToDateTime(Y, M, D, 0, 0, 0, 0) - DayOne).TotalDays) + 1
     End Function
 
-    ' yyyymmdd to text date (14031230 -> "1403/12/30"); "" for an empty or zero value.
+    ' Day number to text date (11481 -> "1381/06/03"); "" for an empty or zero value.
     Public Function NtoD(ByVal DateNo As Object) As String
         If IsNothing(DateNo) OrElse IsDBNull(DateNo) Then Return ""
         Dim N As Long = Val(Digits(DateNo.ToString))
         If N <= 0 Then Return ""
-        Return Format(N \ 10000, "0000") & "/" & Format((N \ 100) Mod 100, "00") & "/" & Format(N Mod 100, "00")
+        Return MtoS(DayOne.AddDays(N - 1))
     End Function
 
     ' A Gregorian date as Persian text "yyyy/mm/dd".

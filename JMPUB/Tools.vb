@@ -267,7 +267,7 @@ Public Module Tools
         Return Lookup("A_TotalAccIdent", "TotalAccCode", "TotalAccDesc", Code)
     End Function
 
-    ' True when the inventory's accounting is closed at the date (yyyymmdd): before its open period (INA_LastState.CalcFDate).
+    ' True when the inventory's accounting is closed at the date (day number): before its open period (INA_LastState.CalcFDate).
     Public Function invaccend(ByVal InvCode As Integer, ByVal DateNo As Integer) As Boolean
         Dim Rs As DataTable = SQLLib.SelectPrm("Select CalcFDate From INA_LastState Where InvCode = @p0", InvCode)
         If Rs.Rows.Count = 0 Then Return False

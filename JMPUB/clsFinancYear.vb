@@ -1,4 +1,4 @@
-' clsFinancYear: the fiscal year in use (A_FinancYearInf row): year, start and end dates as yyyymmdd numbers.
+' clsFinancYear: the fiscal year in use (A_FinancYearInf row): year, start and end dates as day numbers (DateConvert.DtoN).
 Public Class clsFinancYear
     Public Property Financyear As String = ""
     Public Property StartDate As Integer
