@@ -986,6 +986,7 @@ namespace C1.Win.C1FlexGrid
             Changed(); AfterFilter?.Invoke(this, EventArgs.Empty);
         }
         public void ClearFilter() { foreach (var c in cols) (c.Filter as ColumnFilter)?.Reset(); ApplyFilters(); }
+        public void ClearFilter(int col) { (cols[col].Filter as ColumnFilter)?.Reset(); ApplyFilters(); }
 
         // ---- sizing
         public void AutoSizeCols() => AutoSizeCols(0, cols.Count - 1, 4);
