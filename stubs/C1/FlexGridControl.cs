@@ -997,7 +997,7 @@ namespace C1.Win.C1FlexGrid
                 for (int c = Math.Max(0, c1); c <= c2 && c < cols.Count; c++)
                 {
                     int w = 20;
-                    for (int r = Math.Max(0, r1); r <= r2 && r < rows.Count && r < 500; r++) w = Math.Max(w, TextRenderer.MeasureText(g, GetDataDisplay(r, c), Font).Width + extra + 4);
+                    for (int r = Math.Max(0, r1); r <= r2 && r < rows.Count && r < 200; r++) w = Math.Max(w, TextRenderer.MeasureText(g, GetDataDisplay(r, c), Font).Width + extra + 4);
                     cols[c].width = w;
                 }
             Changed();
