@@ -243,7 +243,12 @@ namespace C1.Win.C1FlexGrid.Classic
             set => base.SelectionMode = value == SelModeSettings.flexSelectionByRow ? SelectionModeEnum.RowRange : value == SelModeSettings.flexSelectionByColumn ? SelectionModeEnum.ColumnRange : value == SelModeSettings.flexSelectionListBox ? SelectionModeEnum.ListBox : SelectionModeEnum.CellRange;
         }
         public new RedrawSettings Redraw { get => base.Redraw ? RedrawSettings.flexRDBuffered : RedrawSettings.flexRDNone; set => base.Redraw = value != 0; }
-        public MergeSettings MergeCells { get; set; }
+        public MergeSettings MergeCells
+        {
+            get => merge;
+            set { merge = value; AllowMerging = new[] { AllowMergingEnum.None, AllowMergingEnum.Free, AllowMergingEnum.RestrictRows, AllowMergingEnum.RestrictCols, AllowMergingEnum.RestrictAll, AllowMergingEnum.FixedOnly, AllowMergingEnum.Spill, AllowMergingEnum.Nodes }[Math.Max(0, Math.Min(7, (int)value))]; Invalidate(); }
+        }
+        MergeSettings merge;
         public TabBehaviorSettings TabBehavior { get => KeyActionTab == KeyActionEnum.None ? TabBehaviorSettings.flexTabControls : TabBehaviorSettings.flexTabCells; set => KeyActionTab = value == TabBehaviorSettings.flexTabCells ? KeyActionEnum.MoveAcross : KeyActionEnum.None; }
         public OutlineBarSettings OutlineBar { get; set; }
         public int OutlineCol { get => Tree.Column; set => Tree.Column = value; }

@@ -445,10 +445,12 @@ namespace C1.Win.C1FlexGrid
             Arrange();
             var g = e.Graphics;
             g.Clear(Styles.EmptyArea.BackColor.IsEmpty ? SystemColors.AppWorkspace : Styles.EmptyArea.BackColor);
-            foreach (var lr in lRows)
+            for (int i = 0; i < lRows.Count; i++)
                 foreach (var lc in lCols)
                 {
+                    var lr = lRows[i];
                     int r = lr[0], c = lc[0]; var rc = Mirror(lc[1], lr[1], lc[2], lr[2]);
+                    bool mergeUp = i > 0 && Merges(lRows[i - 1][0], r, c), mergeDown = i + 1 < lRows.Count && Merges(r, lRows[i + 1][0], c);
                     if (!e.ClipRectangle.IntersectsWith(rc)) continue;
                     var st = ResolveStyle(r, c);
                     if (IsCellSelected(r, c)) { st.BackColor = Styles.Highlight.BackColor; st.ForeColor = Styles.Highlight.ForeColor; }
@@ -460,7 +462,8 @@ namespace C1.Win.C1FlexGrid
                         if (oe.Handled) continue;
                         st = oe.Style ?? st; text = oe.Text;
                     }
-                    PaintCell(g, r, c, rc, st, text, DrawCellFlags.All);
+                    PaintCell(g, r, c, rc, st, mergeUp ? "" : text, mergeDown ? DrawCellFlags.Background | DrawCellFlags.Content : DrawCellFlags.All);
+                    if (mergeDown) using (var p = new Pen(GridColor)) g.DrawLine(p, Rtl ? rc.Left : rc.Right - 1, rc.Top, Rtl ? rc.Left : rc.Right - 1, rc.Bottom - 1);
                 }
             if (ShowErrors && (GetRowErrorInfo != null || GetCellErrorInfo != null))
                 foreach (var lr in lRows)
@@ -477,6 +480,15 @@ namespace C1.Win.C1FlexGrid
             {
                 var rc = GetCellRect(row, col); if (!rc.IsEmpty) ControlPaint.DrawFocusRectangle(g, new Rectangle(rc.X + 1, rc.Y + 1, rc.Width - 3, rc.Height - 3));
             }
+        }
+        // vertical merging of equal neighbours in columns that allow it; "restrict" modes also need the column before to merge
+        bool Merges(int r1, int r2, int c)
+        {
+            if (AllowMerging == AllowMergingEnum.None || AllowMerging == AllowMergingEnum.FixedOnly || AllowMerging == AllowMergingEnum.Nodes || r1 < rows.Fixed || c < 0) return false;
+            if (!cols[c].AllowMerging || rows[r1].isNode || rows[r2].isNode) return false;
+            var t = GetDataDisplay(r1, c); if (t == "" || t != GetDataDisplay(r2, c)) return false;
+            if (AllowMerging == AllowMergingEnum.Free || AllowMerging == AllowMergingEnum.Spill || c <= cols.Fixed || !cols[c - 1].AllowMerging) return true;
+            return Merges(r1, r2, c - 1);
         }
         internal void PaintCell(Graphics g, int r, int c, Rectangle rc, CellStyle st, string text, DrawCellFlags flags)
         {
