@@ -490,6 +490,7 @@ namespace C1.Win.C1FlexGrid
             if (AllowMerging == AllowMergingEnum.Free || AllowMerging == AllowMergingEnum.Spill || c <= cols.Fixed || !cols[c - 1].AllowMerging) return true;
             return Merges(r1, r2, c - 1);
         }
+        Rectangle Glyph(Rectangle rc, Row R) { int ind = Math.Max(0, R.level) * Tree.Indent + 3; return new Rectangle(Rtl ? rc.Right - ind - 9 : rc.Left + ind, rc.Top + (rc.Height - 9) / 2, 8, 8); }
         internal void PaintCell(Graphics g, int r, int c, Rectangle rc, CellStyle st, string text, DrawCellFlags flags)
         {
             bool fix = r < rows.Fixed || c < cols.Fixed;
@@ -498,7 +499,14 @@ namespace C1.Win.C1FlexGrid
             if ((flags & DrawCellFlags.Content) == 0) return;
             var inner = Rectangle.Inflate(rc, -2, 0);
             var R = rows[r];
-            if (R.isNode && c == Tree.Column && !fix) { int ind = Math.Max(0, R.level) * Tree.Indent; if (Rtl) inner.Width -= ind; else inner.X += ind; inner.Width = Math.Max(0, inner.Width - (Rtl ? 0 : ind)); }
+            if (R.isNode && c == Tree.Column && !fix)
+            {
+                var gl = Glyph(rc, R);
+                g.DrawRectangle(Pens.Gray, gl); g.DrawLine(Pens.Black, gl.Left + 2, gl.Top + 4, gl.Right - 2, gl.Top + 4);
+                if (R.collapsed) g.DrawLine(Pens.Black, gl.Left + 4, gl.Top + 2, gl.Left + 4, gl.Bottom - 2);
+                int used = Math.Max(0, R.level) * Tree.Indent + 12;
+                inner.Width = Math.Max(0, inner.Width - used); if (!Rtl) inner.X += used;
+            }
             var ck = GetCellCheck(r, c);
             if (ck != CheckEnum.None)
             {
@@ -564,7 +572,7 @@ namespace C1.Win.C1FlexGrid
             }
             if (h.Column < cols.Fixed) { if (cols.Count > cols.Fixed) Select(h.Row, cols.Fixed, h.Row, cols.Count - 1, false); return; }
             var R = rows[h.Row];
-            if (R.isNode && h.Column == Tree.Column) { var ce = new RowColEventArgs(h.Row, h.Column); BeforeCollapse?.Invoke(this, ce); if (!ce.Cancel) { R.Node.Collapsed = !R.collapsed; AfterCollapse?.Invoke(this, ce); } }
+            if (R.isNode && h.Column == Tree.Column && Rectangle.Inflate(Glyph(GetCellRect(h.Row, h.Column), R), 3, 3).Contains(e.Location)) { var ce = new RowColEventArgs(h.Row, h.Column); BeforeCollapse?.Invoke(this, ce); if (!ce.Cancel) { R.Node.Collapsed = !R.collapsed; AfterCollapse?.Invoke(this, ce); } }
             if ((ModifierKeys & Keys.Shift) != 0 && row >= 0) Select(row, col, h.Row, h.Column, true);
             else if (SelectionMode == SelectionModeEnum.ListBox && (ModifierKeys & Keys.Control) != 0) { R.Selected = !R.Selected; Select(h.Row, h.Column); Invalidate(); }
             else
