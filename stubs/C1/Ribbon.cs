@@ -233,7 +233,7 @@ namespace C1.Win.C1Ribbon
     public class C1RibbonForm : Form
     {
         public VisualStyle VisualStyle { get; set; }
-        public bool VisualStyleHolder { get; set; }
+        public VisualStyle VisualStyleHolder { get; set; }
     }
 
     // The status bar: left pane items, a spring, then right pane items.
