@@ -23,7 +23,7 @@ namespace C1.Win.C1Command
         public TabSizeModeEnum TabSizeMode { get; set; }
         public TabStyleEnum TabStyle { get; set; }
         public VisualStyle VisualStyle { get; set; }
-        public bool VisualStyleBase { get; set; }
+        public VisualStyle VisualStyleBase { get; set; }
         public bool CanAutoHide { get; set; }
         public bool AutoHiding { get; set; }
         public BorderStyle BorderStyle { get; set; }

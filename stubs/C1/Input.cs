@@ -104,10 +104,10 @@ namespace C1.Win.C1Input
         public bool DisableOnNoData { get; set; }
         public bool ShowFocusRectangle { get; set; }
         public bool ShowContextMenu { get; set; } = true;
-        public string Label { get; set; }
+        public Control Label { get; set; }
         public VerticalAlignEnum VerticalAlign { get; set; }
         public VisualStyle VisualStyle { get; set; }
-        public bool VisualStyleBaseStyle { get; set; }
+        public VisualStyle VisualStyleBaseStyle { get; set; }
         public Color BorderColor { get; set; }
         public Color DisabledForeColor { get; set; }
         public Color NegativeForeColor { get; set; }
@@ -181,7 +181,7 @@ namespace C1.Win.C1Input
     public class C1Button : Button
     {
         public VisualStyle VisualStyle { get; set; }
-        public bool VisualStyleBaseStyle { get; set; }
+        public VisualStyle VisualStyleBaseStyle { get; set; }
     }
 
     public class DropDownItem : ToolStripMenuItem
@@ -198,7 +198,7 @@ namespace C1.Win.C1Input
         public ToolStripItemCollection Items => menu.Items;
         public DropDownItem DefaultItem { get; set; }
         public VisualStyle VisualStyle { get; set; }
-        public bool VisualStyleBaseStyle { get; set; }
+        public VisualStyle VisualStyleBaseStyle { get; set; }
         protected override void OnClick(EventArgs e)
         {
             if (DefaultItem != null) DefaultItem.PerformClick();
