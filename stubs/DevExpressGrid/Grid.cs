@@ -46,24 +46,24 @@ namespace DevExpress.XtraGrid
             Table.DataError += (s, e) => e.ThrowException = false;
             Table.ColumnHeaderMouseClick += (s, e) => View?.UiHeaderClick(e.ColumnIndex, e);
             Table.ColumnWidthChanged += (s, e) => View?.UiColumnWidth(e.Column.Index, e.Column.Width);
-            bool wasCurrent = false;
-            Table.CellMouseDown += (s, e) => wasCurrent = Table.CurrentCell != null && Table.CurrentCell.RowIndex == e.RowIndex && Table.CurrentCell.ColumnIndex == e.ColumnIndex;
             Table.CellMouseClick += (s, e) =>
             {
                 if (e.RowIndex < 0) return;
                 View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e));
-                if (wasCurrent && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
+                var was = Table.DownCell; Table.DownCell = null;
+                if (was != null && was.RowIndex == e.RowIndex && was.ColumnIndex == e.ColumnIndex && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
             };
             Table.Click += (s, e) => OnClick(e);
             Table.DoubleClick += (s, e) => OnDoubleClick(e);
             Table.MouseClick += (s, e) => { View?.RaiseClick(Outer(e)); OnMouseClick(Outer(e)); };
             Table.MouseDoubleClick += (s, e) => { View?.RaiseDoubleClick(Outer(e)); OnMouseDoubleClick(Outer(e)); };
-            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
+            Table.PreviewKey = e => { View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); return e.Handled; };
+            Table.KeyDown += (s, e) => { if (e.KeyData == Table.Raised) { Table.Raised = Keys.None; return; } View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
             Footer.DefaultCellStyle.SelectionBackColor = Footer.DefaultCellStyle.BackColor = SystemColors.Control;
             Footer.DefaultCellStyle.SelectionForeColor = SystemColors.ControlText;
             Table.KeyUp += (s, e) => { View?.RaiseKeyUp(e); if (!e.Handled) OnKeyUp(e); };
             Table.KeyPress += (s, e) => { View?.RaiseKeyPress(e); if (!e.Handled) OnKeyPress(e); };
-            Table.MouseDown += (s, e) => { View?.RaiseMouse(0, Outer(e)); OnMouseDown(Outer(e)); };
+            Table.MouseDown += (s, e) => { if (!Table.Focused) Table.Focus(); View?.RaiseMouse(0, Outer(e)); OnMouseDown(Outer(e)); };
             Table.MouseUp += (s, e) => { View?.RaiseMouse(1, Outer(e)); OnMouseUp(Outer(e)); };
             Table.MouseMove += (s, e) => View?.RaiseMouse(2, Outer(e));
             Table.MouseWheel += (s, e) => View?.RaiseMouse(3, Outer(e));
@@ -96,6 +96,7 @@ namespace DevExpress.XtraGrid
         public bool ShowOnlyPredefinedDetails { get; set; }
         public bool IsPrintingAvailable => true;
 
+        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Table.Focus(); }
         protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); View?.ColumnsChanged(); View?.EnsureRows(); }
         internal void UpdateNavigator(int pos, int count)
         {
@@ -127,9 +128,28 @@ namespace DevExpress.XtraGrid
     }
 
     // Mono's grid moves its current cell to the first one when its binding context changes; the view keeps its own focus
+    // keys the grid itself would take (Enter, arrows, Tab...) reach the view's KeyDown first; Enter ends an edit and stays on the row
     internal class GridTable : DataGridView
     {
-        internal bool Rebinding; internal Action Rebound;
+        internal DataGridViewCell DownCell;
+        protected override void OnMouseDown(MouseEventArgs e) { DownCell = CurrentCell; base.OnMouseDown(e); }
+        internal bool Rebinding; internal Action Rebound; internal Func<KeyEventArgs, bool> PreviewKey; internal Keys Raised; internal bool EnterMovesNext;
+        static bool Nav(Keys k) { k &= Keys.KeyCode; return k == Keys.Enter || k == Keys.Escape || k == Keys.Tab || k == Keys.Up || k == Keys.Down || k == Keys.Left || k == Keys.Right || k == Keys.PageUp || k == Keys.PageDown || k == Keys.Home || k == Keys.End || k == Keys.Delete || k == Keys.F2; }
+        protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+        {
+            if (!IsCurrentCellInEditMode && Nav(keyData) && PreviewKey != null) { Raised = keyData; if (PreviewKey(new KeyEventArgs(keyData))) return true; }
+            return base.ProcessCmdKey(ref msg, keyData);
+        }
+        protected override bool ProcessDialogKey(Keys keyData)
+        {
+            if ((keyData & Keys.KeyCode) == Keys.Enter && (keyData & (Keys.Control | Keys.Alt)) == 0)
+            {
+                if (IsCurrentCellInEditMode) EndEdit();
+                else if (EnterMovesNext && CurrentCell != null && CurrentCell.ColumnIndex < ColumnCount - 1) CurrentCell = Rows[CurrentCell.RowIndex].Cells[CurrentCell.ColumnIndex + 1];
+                return true;
+            }
+            return base.ProcessDialogKey(keyData);
+        }
         protected override void OnBindingContextChanged(EventArgs e) { Rebinding = true; try { base.OnBindingContextChanged(e); } finally { Rebinding = false; } Rebound?.Invoke(); }
     }
 

@@ -677,6 +677,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 t.RowHeadersVisible = !(this is Views.Grid.GridView gv) || gv.OptionsView.ShowIndicator;
                 t.ColumnHeadersVisible = !(this is Views.Grid.GridView gv2) || gv2.OptionsView.ShowColumnHeaders;
                 t.MultiSelect = OptionsSelection.MultiSelect;
+                GridControl.Table.EnterMovesNext = this is Views.Grid.GridView nv && nv.OptionsNavigation.EnterMoveNextColumn;
                 var full = !OptionsBehavior.Editable || OptionsSelection.MultiSelect && OptionsSelection.MultiSelectMode != Views.Grid.GridMultiSelectMode.CellSelect;
                 t.SelectionMode = full ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.RowHeaderSelect;
                 GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || findText.Length > 0;
