@@ -41,8 +41,6 @@ namespace DevExpress.XtraGrid
             Table.CellBeginEdit += (s, e) => { if (View != null && !View.UiBeginEdit(e.RowIndex, e.ColumnIndex)) e.Cancel = true; };
             Table.EditingControlShowing += (s, e) => View?.UiShownEditor();
             Table.CellEndEdit += (s, e) => View?.UiEdited(e.RowIndex, e.ColumnIndex);
-            Table.CurrentCellDirtyStateChanged += (s, e) => { if (Table.CurrentCell is DataGridViewCheckBoxCell) Table.CommitEdit(DataGridViewDataErrorContexts.Commit); };
-            Table.CellValueChanged += (s, e) => { if (Table.CurrentCell is DataGridViewCheckBoxCell && !Table.IsCurrentCellInEditMode) View?.UiEdited(e.RowIndex, e.ColumnIndex); };
             Table.DataError += (s, e) => e.ThrowException = false;
             Table.ColumnHeaderMouseClick += (s, e) => View?.UiHeaderClick(e.ColumnIndex, e);
             Table.ColumnWidthChanged += (s, e) => View?.UiColumnWidth(e.Column.Index, e.Column.Width);
@@ -50,6 +48,7 @@ namespace DevExpress.XtraGrid
             {
                 if (e.RowIndex < 0) return;
                 View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e));
+                if (e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && Table.Rows[e.RowIndex].Cells[e.ColumnIndex] is DataGridViewCheckBoxCell) { View?.UiToggle(e.RowIndex, e.ColumnIndex); return; }
                 var was = Table.DownCell; Table.DownCell = null;
                 if (was != null && was.RowIndex == e.RowIndex && was.ColumnIndex == e.ColumnIndex && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
             };

@@ -659,7 +659,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     foreach (var c in vis)
                     {
                         DataGridViewColumn dc = ColumnType(c) == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
-                        dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c); dc.SortMode = DataGridViewColumnSortMode.Programmatic;
+                        dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                         if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
                         t.Columns.Add(dc);
@@ -786,6 +786,15 @@ namespace DevExpress.XtraGrid.Views.Base
             CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(r, c, v));
             try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); SyncRow(r); }
             HiddenEditor?.Invoke(this, EventArgs.Empty);
+        }
+        // check cells toggle on a click, through the same events as an edit
+        internal void UiToggle(int r, int k)
+        {
+            if (r < 0 || r >= rows.Count || k >= shownCols.Count || CellReadOnly(shownCols[k])) return;
+            var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e); if (e.Cancel) return;
+            var c = shownCols[k]; var v = !(GetRowCellValue(r, c) is true);
+            CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(r, c, v));
+            try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); }
         }
         internal void UiShownEditor() => ShownEditor?.Invoke(this, EventArgs.Empty);
         internal void UiHeaderClick(int k, MouseEventArgs m)
