@@ -651,14 +651,14 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 if (t.IsCurrentCellInEditMode) t.CancelEdit();
                 var vis = VisibleColumnsInOrder();
-                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name));
+                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name + ":" + IsCheck(c)));
                 if (sig != columnsSig)
                 {
                     columnsSig = sig; shownCols = vis;
                     t.Rows.Clear(); t.Columns.Clear();
                     foreach (var c in vis)
                     {
-                        DataGridViewColumn dc = ColumnType(c) == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
+                        DataGridViewColumn dc = IsCheck(c) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
                         dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                         if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
@@ -692,7 +692,7 @@ namespace DevExpress.XtraGrid.Views.Base
             for (int k = 0; k < shownCols.Count && k < r.Cells.Count; k++)
             {
                 var c = shownCols[k]; var v = ListValue(li, c);
-                r.Cells[k].Value = r.Cells[k] is DataGridViewCheckBoxCell ? (v is bool b ? b : (object)false) : DisplayText(li, c, v);
+                r.Cells[k].Value = r.Cells[k] is DataGridViewCheckBoxCell ? Checked(c, v) : (object)DisplayText(li, c, v);
                 r.Cells[k].ErrorText = h == focused ? GetColumnError(c) : "";
             }
             StyleRow(r, h);
@@ -792,10 +792,13 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (r < 0 || r >= rows.Count || k >= shownCols.Count || CellReadOnly(shownCols[k])) return;
             var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e); if (e.Cancel) return;
-            var c = shownCols[k]; var v = !(GetRowCellValue(r, c) is true);
+            var c = shownCols[k]; var old = GetRowCellValue(r, c);
+            object v = c.ColumnEdit is RepositoryItemCheckEdit ce ? (Checked(c, old) ? ce.ValueUnchecked : ce.ValueChecked) : !(old is true);
             CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(r, c, v));
             try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); }
         }
+        bool IsCheck(GridColumn c) => c.ColumnEdit is RepositoryItemCheckEdit || c.ColumnEdit == null && ColumnType(c) == typeof(bool);
+        static bool Checked(GridColumn c, object v) => c.ColumnEdit is RepositoryItemCheckEdit ce ? ce.GetDisplayText(v) == "Checked" : v is true;
         internal void UiShownEditor() => ShownEditor?.Invoke(this, EventArgs.Empty);
         internal void UiHeaderClick(int k, MouseEventArgs m)
         {
