@@ -236,6 +236,11 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         internal override void StyleRow(DataGridViewRow r, int h)
         {
+            if (RowHeight > 0 || CalcRowHeight != null)
+            {
+                var he = new RowHeightEventArgs(h, RowHeight > 0 ? RowHeight : r.Height); CalcRowHeight?.Invoke(this, he);
+                if (he.RowHeight > 0) r.Height = he.RowHeight;
+            }
             if (RowStyle != null)
             {
                 var e = new RowStyleEventArgs(h); RowStyle(this, e);
@@ -256,6 +261,12 @@ namespace DevExpress.XtraGrid.Views.Grid
                     if (e.Appearance.Font != null) r.Cells[k].Style.Font = e.Appearance.Font;
                 }
             }
+        }
+        internal override RepositoryItem EditorFor(int r, GridColumn c)
+        {
+            var e = new CustomRowCellEditEventArgs(r, c, c.ColumnEdit);
+            CustomRowCellEdit?.Invoke(this, e); CustomRowCellEditForEditing?.Invoke(this, e);
+            return e.RepositoryItem;
         }
         internal override void UiCellClick(int r, int k, MouseEventArgs m)
         {

@@ -544,10 +544,10 @@ namespace DevExpress.XtraGrid.Views.Base
         BaseEdit editor; int edRow; GridColumn edCol;
         bool ShowInplace(int r, int k)
         {
-            var t = Shown; var c = shownCols[k];
-            if (c.ColumnEdit == null || c.ColumnEdit is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
+            var t = Shown; var c = shownCols[k]; var item = EditorFor(r, c);
+            if (item == null || item is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
             CloseInplace(true);
-            var ed = c.ColumnEdit.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
+            var ed = item.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
             ed.EditValue = v is DBNull ? null : v; var rc = t.GetCellDisplayRectangle(k, r, false); rc.Offset(t.Location); ed.Bounds = rc; ed.RightToLeft = t.RightToLeft;
             editor = ed; edRow = r; edCol = c;
             ed.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab) { CloseInplace(true); e.Handled = true; } else if (e.KeyCode == Keys.Escape) { CloseInplace(false); e.Handled = true; } };
@@ -797,6 +797,7 @@ namespace DevExpress.XtraGrid.Views.Base
             CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(r, c, v));
             try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); }
         }
+        internal virtual RepositoryItem EditorFor(int r, GridColumn c) => c.ColumnEdit;
         bool IsCheck(GridColumn c) => c.ColumnEdit is RepositoryItemCheckEdit || c.ColumnEdit == null && ColumnType(c) == typeof(bool);
         static bool Checked(GridColumn c, object v) => c.ColumnEdit is RepositoryItemCheckEdit ce ? ce.GetDisplayText(v) == "Checked" : v is true;
         internal void UiShownEditor() => ShownEditor?.Invoke(this, EventArgs.Empty);
