@@ -246,7 +246,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 var e = new RowStyleEventArgs(h); RowStyle(this, e);
                 if (!e.Appearance.BackColor.IsEmpty) r.DefaultCellStyle.BackColor = e.Appearance.BackColor;
                 if (!e.Appearance.ForeColor.IsEmpty) r.DefaultCellStyle.ForeColor = e.Appearance.ForeColor;
-                if (e.Appearance.Font != null) r.DefaultCellStyle.Font = e.Appearance.Font;
+                if (e.Appearance.Options.UseFont) r.DefaultCellStyle.Font = e.Appearance.Font;
             }
             if (RowCellStyle != null || CustomRowCellEdit != null)
             {
@@ -258,7 +258,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                     var e = new RowCellStyleEventArgs(h, vis[k], GetRowCellValue(h, vis[k])); RowCellStyle(this, e);
                     if (!e.Appearance.BackColor.IsEmpty) r.Cells[k].Style.BackColor = e.Appearance.BackColor;
                     if (!e.Appearance.ForeColor.IsEmpty) r.Cells[k].Style.ForeColor = e.Appearance.ForeColor;
-                    if (e.Appearance.Font != null) r.Cells[k].Style.Font = e.Appearance.Font;
+                    if (e.Appearance.Options.UseFont) r.Cells[k].Style.Font = e.Appearance.Font;
                 }
             }
         }

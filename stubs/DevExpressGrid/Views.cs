@@ -661,6 +661,11 @@ namespace DevExpress.XtraGrid.Views.Base
                         DataGridViewColumn dc = IsCheck(c) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
                         dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                         if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
+                        var ap = c.AppearanceCell;
+                        if (!ap.BackColor.IsEmpty) dc.DefaultCellStyle.BackColor = ap.BackColor;
+                        if (!ap.ForeColor.IsEmpty) dc.DefaultCellStyle.ForeColor = ap.ForeColor;
+                        if (ap.Options.UseFont) dc.DefaultCellStyle.Font = ap.Font;
+                        if (ap.TextOptions.HAlignment != HorzAlignment.Default) dc.DefaultCellStyle.Alignment = ap.TextOptions.HAlignment == HorzAlignment.Center ? DataGridViewContentAlignment.MiddleCenter : ap.TextOptions.HAlignment == HorzAlignment.Far ? DataGridViewContentAlignment.MiddleRight : DataGridViewContentAlignment.MiddleLeft;
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
                         t.Columns.Add(dc);
                     }
