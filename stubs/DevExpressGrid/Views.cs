@@ -170,7 +170,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         // ---- data
         internal IList List { get { EnsureRows(); return list; } }
-        internal void DataChanged(bool rebind) { if (rebind) Unwatch(); dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
+        internal void DataChanged(bool rebind) { if (rebind) { Unwatch(); focused = InvalidRowHandle; } dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
         void Unwatch() { if (watched != null) watched.ListChanged -= OnListChanged; watched = null; list = null; }
         void OnListChanged(object s, ListChangedEventArgs e)
         {
@@ -197,6 +197,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (!dirty || syncing) return;
             syncing = true;
+            int before = focused; var beforeItem = list != null && before >= 0 && before < rows.Count && rows[before] < list.Count ? list[rows[before]] : null;
             try
             {
                 dirty = false;
@@ -204,9 +205,11 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (list != null && props == null) props = ListBindingHelper.GetListItemProperties(list);
                 if (list != null && Columns.Count == 0 && OptionsBehavior.AutoPopulateColumns) PopulateColumns();
                 BuildRows();
+                if (beforeItem != null && list != null) { int h = rows.IndexOf(list.IndexOf(beforeItem)); if (h >= 0) focused = h; }
             }
             finally { syncing = false; }
             SyncGrid();
+            if (focused != before) FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(before, focused));
         }
         void BuildRows()
         {
