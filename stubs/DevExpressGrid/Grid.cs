@@ -56,6 +56,8 @@ namespace DevExpress.XtraGrid
             Table.DoubleClick += (s, e) => OnDoubleClick(e);
             Table.MouseClick += (s, e) => { View?.RaiseClick(Outer(e)); OnMouseClick(Outer(e)); };
             Table.MouseDoubleClick += (s, e) => { View?.RaiseDoubleClick(Outer(e)); OnMouseDoubleClick(Outer(e)); };
+            Table.KeyDown += (s, e) => { if (e.KeyData == (Keys.Control | Keys.F) && View != null && View.OptionsFind.AllowFindPanel) { FindBox.Visible = true; FindBox.Focus(); } };
+            FindBox.KeyDown += (s, e) => { if (e.KeyCode == Keys.Escape) { FindBox.Text = ""; Table.Focus(); } else if (e.KeyCode == Keys.Down || e.KeyCode == Keys.Enter) Table.Focus(); };
             Table.PreviewKey = e => { View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); return e.Handled; };
             Table.KeyDown += (s, e) => { if (e.KeyData == Table.Raised) { Table.Raised = Keys.None; return; } View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
             Footer.DefaultCellStyle.SelectionBackColor = Footer.DefaultCellStyle.BackColor = SystemColors.Control;

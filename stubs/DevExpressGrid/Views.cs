@@ -688,7 +688,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 GridControl.Table.EnterMovesNext = this is Views.Grid.GridView nv && nv.OptionsNavigation.EnterMoveNextColumn;
                 var full = !OptionsBehavior.Editable || OptionsSelection.MultiSelect && OptionsSelection.MultiSelectMode != Views.Grid.GridMultiSelectMode.CellSelect;
                 t.SelectionMode = full ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.RowHeaderSelect;
-                GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || findText.Length > 0;
+                GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || OptionsView.ShowAutoFilterRow || findText.Length > 0 || GridControl.FindBox.Focused;
             }
             finally { showing = false; }
             SyncFooter();
