@@ -99,7 +99,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public IEnumerator GetEnumerator() => GetType().GetProperties().Where(p => p.PropertyType == typeof(AppearanceObject)).Select(p => p.GetValue(this)).GetEnumerator();
         AppearanceObject A(ref AppearanceObject a) => a ?? (a = new AppearanceObject());
         AppearanceObject row, evenRow, oddRow, focusedRow, focusedCell, selectedRow, headerPanel, footerPanel, groupRow, groupPanel, groupFooter, filterPanel, preview, empty, viewCaption, bandPanel, headerFilterButton, headerArea,
-            hideSelectionRow, rowHeaderArea, headerGroupLine, filterHeaderArea, fieldValue, fieldHeader, dataHeaderArea, customTotalCell, columnHeaderArea, cell, card, fieldCaption, fieldValueTotal, grandTotalCell, totalCell, lines, topNewRow, evenRow2, detailTip, groupButton, cardCaption, focusedCardCaption, seriesBack;
+            hideSelectionRow, rowHeaderArea, headerGroupLine, filterHeaderArea, fieldValue, fieldHeader, dataHeaderArea, customTotalCell, columnHeaderArea, cell, card, fieldCaption, fieldValueTotal, grandTotalCell, totalCell, lines, topNewRow, detailTip, groupButton, cardCaption, focusedCardCaption;
         public AppearanceObject Row => A(ref row); public AppearanceObject EvenRow => A(ref evenRow); public AppearanceObject OddRow => A(ref oddRow);
         public AppearanceObject FocusedRow => A(ref focusedRow); public AppearanceObject FocusedCell => A(ref focusedCell); public AppearanceObject SelectedRow => A(ref selectedRow);
         public AppearanceObject HeaderPanel => A(ref headerPanel); public AppearanceObject FooterPanel => A(ref footerPanel); public AppearanceObject GroupRow => A(ref groupRow);
@@ -823,7 +823,6 @@ namespace DevExpress.XtraGrid.Views.Base
         internal virtual void UiCellClick(int r, int k, MouseEventArgs m) { }
     }
 
-    public interface ISupportsRowCellClick { }
     public class ColumnViewFilter
     {
         readonly ColumnView v; internal ColumnViewFilter(ColumnView v) { this.v = v; }
