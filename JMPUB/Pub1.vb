@@ -43,8 +43,17 @@ Public Module Pub1
     Public rsConfig As DataView
 
     Public RepPath As String = ""
-    Public PubRepPath As String = ""
-    Public Mali_RepPath As String = ""
+    ' The report folder of the running system (objConnect.RepPath) without its closing "\".
+    Public ReadOnly Property PubRepPath As String
+        Get
+            Return mvarrepPath.TrimEnd("\"c)
+        End Get
+    End Property
+    Public ReadOnly Property Mali_RepPath As String
+        Get
+            Return mvarrepPath.TrimEnd("\"c)
+        End Get
+    End Property
     Public Buyer_Company As String = ""
 
     Public cond As String = ""
@@ -68,11 +77,22 @@ Public Module Pub1
     Public ErrDataFNames As String = ""
 
     Public ArrayMonth() As String = {"", "فروردين", "ارديبهشت", "خرداد", "تير", "مرداد", "شهريور", "مهر", "آبان", "آذر", "دي", "بهمن", "اسفند"}
-    ' Labels by CallTypeEnum: 1 goods, 2 assets (kept by place), 3 services.
-    Public InvLabel As New List(Of String) From {"انبار", "انبار", "محل", "واحد"}
-    Public GoodLabel As New List(Of String) From {"كالا", "كالا", "اموال", "خدمت"}
-    Public GoodCodeLabel As New List(Of String) From {"كد كالا", "كد كالا", "كد اموال", "كد خدمت"}
-    Public GoodNameLabel As New List(Of String) From {"نام كالا", "نام كالا", "نام اموال", "شرح خدمت"}
+    ' Labels by CallTypeEnum: 2 assets (kept by place), 3 services, any other goods.
+    Public Class CallLabels
+        Private ReadOnly Texts() As String
+        Public Sub New(ByVal Goods As String, ByVal Assets As String, ByVal Services As String)
+            Texts = {Goods, Goods, Assets, Services}
+        End Sub
+        Default Public ReadOnly Property Item(ByVal CallType As Integer) As String
+            Get
+                Return Texts(If(CallType >= 0 And CallType <= 3, CallType, 1))
+            End Get
+        End Property
+    End Class
+    Public InvLabel As New CallLabels("انبار", "محل", "واحد")
+    Public GoodLabel As New CallLabels("كالا", "اموال", "خدمت")
+    Public GoodCodeLabel As New CallLabels("كد كالا", "كد اموال", "كد خدمت")
+    Public GoodNameLabel As New CallLabels("نام كالا", "نام اموال", "شرح خدمت")
 
     ' The error stack of SQLLib.PushErr/PopErr.
     Public Structure ErrItem
@@ -358,101 +378,103 @@ Public Module Pub1
         Services = 3
         srch = 55
     End Enum
+    ' Values are the search codes of Z_reportFieldSearch (fieldType): 1 total, 2 subsidiary, 3 detail account, 4 good,
+    ' 6 receipt/payment group, 10 personnel, 11 cost center.
     Public Enum enmSearchCode
-        accDetail = 1
-        AccID = 2
-        Accounting = 3
-        AccountingCodes = 4
-        Acc_Code = 5
-        AmalGoods = 6
-        AmalYar = 7
-        Asst = 8
-        AsstantCode = 9
-        AstAcc = 10
-        ASTACCSRCH = 11
-        ASTAMAN = 12
-        AstCode = 13
-        ASTGATI = 14
-        ChartCode = 15
-        CostCenter = 16
-        CostCode = 17
-        Costs = 18
-        Detail = 19
-        DetailAcc = 20
-        DetailCode = 21
-        DetailSrch = 22
-        Detail_Acc = 23
-        DscSrchBranchItem1 = 24
-        DtlAcc = 25
-        enm2Digit = 26
-        enmACCreditFile = 27
-        enmAsstant = 28
-        enmBankCode = 29
-        enmCost = 30
-        enmCostCenter = 31
-        enmDetailAcc = 32
-        enmDetailCode = 33
-        enmDetailSearch = 34
-        enmGood = 35
-        enmGoodCode = 36
-        enmIS_AstAccCode = 37
-        enmIS_DetailAccCode = 38
-        enmIS_SubAccCode1 = 39
-        enmIS_SubAccCode3 = 40
-        enmIS_SubAccCode4 = 41
-        enmPcode = 42
-        enmPerson = 43
-        enmProdCode = 44
-        enmSearchAccDetail_Arm = 45
-        enmSearchGood = 46
-        enmTotal = 47
-        enSrchAsstantAccC = 48
-        enSrchDetailCode = 49
-        enSrchTotalCode = 50
-        e_accDetail = 51
-        e_GoodName = 52
-        GoodCode = 53
-        GoodDsc = 54
-        GoodSearch = 55
-        IndexGoodCode = 56
-        InqAst = 57
-        InqKol = 58
-        LedgerGl = 59
-        mDetailAcc = 60
-        ModeAcc = 61
-        Moein = 62
-        ncDetailAccNumber = 63
-        PersonnalCode = 64
-        RPSku = 65
-        scDetail = 66
-        scDetailAcc = 67
-        SCdstGood = 68
-        scGood = 69
-        SCH_GOOD = 70
-        scPArticl4 = 71
-        scPcode = 72
-        SearchAccInfo = 73
-        SearchByDetail = 74
-        SearchByIdent = 75
-        SearchCode = 76
-        SearchGoods = 77
-        SearchID = 78
-        SearchSanadForm = 79
-        SerachByGoodCode = 80
-        srchAcc = 81
-        srchAccDetailLevel = 82
-        srchAccIdent = 83
-        SrchAllAct = 84
-        SrchByAccCode = 85
-        SrchByAccName = 86
-        srchCustomerType = 87
-        SrchDasteAsnaf = 88
-        srchDetailAcc = 89
-        SrchGoods = 90
-        srchInGood = 91
-        srchPerson = 92
-        srchRPGroup = 93
-        total = 94
+        accDetail = 3
+        AccID = 101
+        Accounting = 102
+        AccountingCodes = 103
+        Acc_Code = 104
+        AmalGoods = 105
+        AmalYar = 106
+        Asst = 2
+        AsstantCode = 2
+        AstAcc = 2
+        ASTACCSRCH = 2
+        ASTAMAN = 107
+        AstCode = 2
+        ASTGATI = 108
+        ChartCode = 109
+        CostCenter = 11
+        CostCode = 11
+        Costs = 11
+        Detail = 3
+        DetailAcc = 3
+        DetailCode = 3
+        DetailSrch = 3
+        Detail_Acc = 3
+        DscSrchBranchItem1 = 110
+        DtlAcc = 3
+        enm2Digit = 111
+        enmACCreditFile = 112
+        enmAsstant = 2
+        enmBankCode = 113
+        enmCost = 11
+        enmCostCenter = 11
+        enmDetailAcc = 3
+        enmDetailCode = 3
+        enmDetailSearch = 3
+        enmGood = 4
+        enmGoodCode = 4
+        enmIS_AstAccCode = 2
+        enmIS_DetailAccCode = 3
+        enmIS_SubAccCode1 = 114
+        enmIS_SubAccCode3 = 115
+        enmIS_SubAccCode4 = 116
+        enmPcode = 10
+        enmPerson = 10
+        enmProdCode = 117
+        enmSearchAccDetail_Arm = 3
+        enmSearchGood = 4
+        enmTotal = 1
+        enSrchAsstantAccC = 2
+        enSrchDetailCode = 118
+        enSrchTotalCode = 1
+        e_accDetail = 3
+        e_GoodName = 4
+        GoodCode = 4
+        GoodDsc = 4
+        GoodSearch = 4
+        IndexGoodCode = 4
+        InqAst = 2
+        InqKol = 1
+        LedgerGl = 1
+        mDetailAcc = 3
+        ModeAcc = 119
+        Moein = 2
+        ncDetailAccNumber = 3
+        PersonnalCode = 10
+        RPSku = 120
+        scDetail = 3
+        scDetailAcc = 3
+        SCdstGood = 4
+        scGood = 4
+        SCH_GOOD = 4
+        scPArticl4 = 121
+        scPcode = 10
+        SearchAccInfo = 122
+        SearchByDetail = 3
+        SearchByIdent = 123
+        SearchCode = 124
+        SearchGoods = 4
+        SearchID = 125
+        SearchSanadForm = 126
+        SerachByGoodCode = 4
+        srchAcc = 127
+        srchAccDetailLevel = 3
+        srchAccIdent = 128
+        SrchAllAct = 129
+        SrchByAccCode = 130
+        SrchByAccName = 131
+        srchCustomerType = 132
+        SrchDasteAsnaf = 133
+        srchDetailAcc = 3
+        SrchGoods = 4
+        srchInGood = 4
+        srchPerson = 10
+        srchRPGroup = 6
+        total = 1
     End Enum
     Public Enum enuSRCH_Type
         AutoSrchVchr = 1

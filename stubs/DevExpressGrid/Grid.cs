@@ -19,7 +19,7 @@ namespace DevExpress.XtraGrid
     public class GridControl : UserControl, ISupportInitialize
     {
         public const int InvalidRowHandle = int.MinValue, NewItemRowHandle = int.MinValue + 1, AutoFilterRowHandle = int.MinValue + 2;
-        internal readonly DataGridView Table = new DataGridView { Dock = DockStyle.Fill, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersWidth = 24, SelectionMode = DataGridViewSelectionMode.RowHeaderSelect };
+        internal readonly GridTable Table = new GridTable { Dock = DockStyle.Fill, AllowUserToAddRows = false, AllowUserToDeleteRows = false, RowHeadersWidth = 24, SelectionMode = DataGridViewSelectionMode.RowHeaderSelect };
         internal readonly DataGridView Footer = new DataGridView { Dock = DockStyle.Bottom, Height = 24, ReadOnly = true, ColumnHeadersVisible = false, RowHeadersWidth = 24, AllowUserToAddRows = false, Visible = false, ScrollBars = ScrollBars.None };
         internal readonly TextBox FindBox = new TextBox { Dock = DockStyle.Top, Visible = false };
         readonly Panel navPanel = new Panel { Dock = DockStyle.Bottom, Height = 24, Visible = false };
@@ -29,14 +29,15 @@ namespace DevExpress.XtraGrid
         public GridControl()
         {
             Controls.Add(Table); Controls.Add(FindBox); Controls.Add(Footer); Controls.Add(navPanel);
-            foreach (var t in new[] { ">|", ">", "<", "|<" })
+            foreach (var t in new[] { "-", "+", ">|", ">", "<", "|<" })
             {
-                var b = new Button { Text = t, Dock = DockStyle.Left, Width = 28 }; navPanel.Controls.Add(b);
-                b.Click += (s, e) => { if (FocusedView is ColumnView v) { if (t == "|<") v.MoveFirst(); else if (t == "<") v.MovePrev(); else if (t == ">") v.MoveNext(); else v.MoveLast(); } };
+                var b = new Button { Text = t, Dock = DockStyle.Left, Width = 28, Tag = t }; navPanel.Controls.Add(b);
+                b.Click += (s, e) => { if (FocusedView is ColumnView v) { if (t == "|<") v.MoveFirst(); else if (t == "<") v.MovePrev(); else if (t == ">") v.MoveNext(); else if (t == ">|") v.MoveLast(); else if (t == "+") v.AddNewRow(); else v.DeleteSelectedRows(); } };
             }
             navPanel.Controls.Add(navLabel); navLabel.BringToFront();
             FindBox.TextChanged += (s, e) => (MainView as ColumnView)?.ApplyFindFilter(FindBox.Text);
-            Table.CurrentCellChanged += (s, e) => View?.UiCurrentCell();
+            Table.CurrentCellChanged += (s, e) => { if (!Table.Rebinding) View?.UiCurrentCell(); };
+            Table.Rebound = () => View?.ShowFocus();
             Table.CellBeginEdit += (s, e) => { if (View != null && !View.UiBeginEdit(e.RowIndex, e.ColumnIndex)) e.Cancel = true; };
             Table.EditingControlShowing += (s, e) => View?.UiShownEditor();
             Table.CellEndEdit += (s, e) => View?.UiEdited(e.RowIndex, e.ColumnIndex);
@@ -45,21 +46,39 @@ namespace DevExpress.XtraGrid
             Table.DataError += (s, e) => e.ThrowException = false;
             Table.ColumnHeaderMouseClick += (s, e) => View?.UiHeaderClick(e.ColumnIndex, e);
             Table.ColumnWidthChanged += (s, e) => View?.UiColumnWidth(e.Column.Index, e.Column.Width);
-            Table.CellMouseClick += (s, e) => { if (e.RowIndex >= 0) View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e)); };
-            Table.Click += (s, e) => View?.RaiseClick();
-            Table.DoubleClick += (s, e) => View?.RaiseDoubleClick();
-            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled && e.KeyCode == Keys.Delete && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows == DefaultBoolean.True && !Table.IsCurrentCellInEditMode) v.DeleteSelectedRows(); };
-            Table.KeyUp += (s, e) => View?.RaiseKeyUp(e);
-            Table.KeyPress += (s, e) => View?.RaiseKeyPress(e);
-            Table.MouseDown += (s, e) => View?.RaiseMouse(0, Outer(e));
-            Table.MouseUp += (s, e) => View?.RaiseMouse(1, Outer(e));
+            bool wasCurrent = false;
+            Table.CellMouseDown += (s, e) => wasCurrent = Table.CurrentCell != null && Table.CurrentCell.RowIndex == e.RowIndex && Table.CurrentCell.ColumnIndex == e.ColumnIndex;
+            Table.CellMouseClick += (s, e) =>
+            {
+                if (e.RowIndex < 0) return;
+                View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e));
+                if (wasCurrent && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
+            };
+            Table.Click += (s, e) => OnClick(e);
+            Table.DoubleClick += (s, e) => OnDoubleClick(e);
+            Table.MouseClick += (s, e) => { View?.RaiseClick(Outer(e)); OnMouseClick(Outer(e)); };
+            Table.MouseDoubleClick += (s, e) => { View?.RaiseDoubleClick(Outer(e)); OnMouseDoubleClick(Outer(e)); };
+            Table.KeyDown += (s, e) => { View?.RaiseKeyDown(e); if (!e.Handled) OnKeyDown(e); if (!e.Handled && e.KeyData == (Keys.Control | Keys.Delete) && View is ColumnView v && v.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False && v.OptionsBehavior.Editable) v.DeleteSelectedRows(); };
+            Footer.DefaultCellStyle.SelectionBackColor = Footer.DefaultCellStyle.BackColor = SystemColors.Control;
+            Footer.DefaultCellStyle.SelectionForeColor = SystemColors.ControlText;
+            Table.KeyUp += (s, e) => { View?.RaiseKeyUp(e); if (!e.Handled) OnKeyUp(e); };
+            Table.KeyPress += (s, e) => { View?.RaiseKeyPress(e); if (!e.Handled) OnKeyPress(e); };
+            Table.MouseDown += (s, e) => { View?.RaiseMouse(0, Outer(e)); OnMouseDown(Outer(e)); };
+            Table.MouseUp += (s, e) => { View?.RaiseMouse(1, Outer(e)); OnMouseUp(Outer(e)); };
             Table.MouseMove += (s, e) => View?.RaiseMouse(2, Outer(e));
             Table.MouseWheel += (s, e) => View?.RaiseMouse(3, Outer(e));
             Table.Enter += (s, e) => View?.RaiseFocus(true);
             Table.Leave += (s, e) => View?.RaiseFocus(false);
         }
         ColumnView View => mainView as ColumnView;
-        MouseEventArgs Outer(MouseEventArgs e) { var p = PointToClient(Table.PointToScreen(e.Location)); return new MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta); }
+        // the views' mouse events carry the editors library's DXMouseEventArgs when it has one
+        static readonly Type dxMouse = Type.GetType("DevExpress.Utils.DXMouseEventArgs, DevExpress");
+        MouseEventArgs Outer(MouseEventArgs e)
+        {
+            var p = PointToClient(Table.PointToScreen(e.Location));
+            try { if (dxMouse != null) return (MouseEventArgs)Activator.CreateInstance(dxMouse, e.Button, e.Clicks, p.X, p.Y, e.Delta); } catch (MissingMethodException) { }
+            return new MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta);
+        }
 
         [DefaultValue(null)] public object DataSource { get => dataSource; set { dataSource = value; (mainView as ColumnView)?.DataChanged(true); } }
         public string DataMember { get => dataMember; set { dataMember = value ?? ""; (mainView as ColumnView)?.DataChanged(true); } }
@@ -76,10 +95,12 @@ namespace DevExpress.XtraGrid
         public object MenuManager { get; set; }
         public bool ShowOnlyPredefinedDetails { get; set; }
         public bool IsPrintingAvailable => true;
-        public new ControlCollection Controls => base.Controls;
 
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); View?.ColumnsChanged(); View?.EnsureRows(); }
         internal void UpdateNavigator(int pos, int count)
         {
+            foreach (Control b in navPanel.Controls) if (b.Tag is string t && (t == "+" || t == "-"))
+                    b.Visible = View != null && View.OptionsBehavior.Editable && (t == "+" ? EmbeddedNavigator.Buttons.Append.Visible && View.OptionsBehavior.AllowAddRows != DefaultBoolean.False : EmbeddedNavigator.Buttons.Remove.Visible && View.OptionsBehavior.AllowDeleteRows != DefaultBoolean.False);
             var fmt = string.IsNullOrEmpty(EmbeddedNavigator.TextStringFormat) ? "{0} / {1}" : EmbeddedNavigator.TextStringFormat;
             navLabel.Text = string.Format(fmt, pos + 1, count);
         }
@@ -103,6 +124,13 @@ namespace DevExpress.XtraGrid
         public void ExportToRtf(string path) => mainView?.ExportToRtf(path);
 
         public class ViewRepository : List<BaseView> { internal ViewRepository() { } public void AddRange(BaseView[] views) => base.AddRange(views); }
+    }
+
+    // Mono's grid moves its current cell to the first one when its binding context changes; the view keeps its own focus
+    internal class GridTable : DataGridView
+    {
+        internal bool Rebinding; internal Action Rebound;
+        protected override void OnBindingContextChanged(EventArgs e) { Rebinding = true; try { base.OnBindingContextChanged(e); } finally { Rebinding = false; } Rebound?.Invoke(); }
     }
 
     public class RepositoryItemList : List<RepositoryItem> { public void AddRange(RepositoryItem[] items) => base.AddRange(items); }
@@ -145,12 +173,15 @@ namespace DevExpress.XtraGrid
     {
         public GridSummaryItem() { }
         public GridSummaryItem(SummaryItemType type, string field, string format) { SummaryType = type; FieldName = field; DisplayFormat = format; }
-        public SummaryItemType SummaryType { get; set; } = SummaryItemType.None;
-        public string FieldName { get; set; } = "";
+        SummaryItemType type = SummaryItemType.None; string field = "";
+        public SummaryItemType SummaryType { get => type; set { type = value; Owner?.View?.UpdateSummary(); } }
+        public string FieldName { get => field; set { field = value ?? ""; Owner?.View?.UpdateSummary(); } }
         public string DisplayFormat { get; set; } = "";
         public object Tag { get; set; }
         public SummaryMode Mode { get; set; }
-        public object SummaryValue { get; internal set; }
+        object summaryValue;
+        internal DevExpress.XtraGrid.Columns.GridColumn Owner;
+        public object SummaryValue { get { Owner?.View?.EnsureSummaries(); return summaryValue; } internal set => summaryValue = value; }
         public string ShowInGroupColumnFooterName { get; set; }
         public virtual string GetDisplayText(object value, bool _ = false)
         {
@@ -191,7 +222,7 @@ namespace DevExpress.XtraGrid
         public GridColumnSummaryItem(SummaryItemType type) { SummaryType = type; }
         public GridColumnSummaryItem(SummaryItemType type, string field, string format) : base(type, field, format) { }
         public GridColumnSummaryItem(SummaryItemType type, string field, string format, object tag) : base(type, field, format) { Tag = tag; }
-        public GridColumn Column { get; internal set; }
+        public GridColumn Column => Owner;
         public string SummaryText => GetDisplayText(SummaryValue);
     }
 

@@ -30,8 +30,9 @@ namespace DevExpress.XtraGrid.Columns
         int visibleIndex = -1, width = 75; bool visible; ColumnSortOrder sortOrder;
         public GridColumn() { Summary = new GridColumnSummaryItemCollection(this); }
         public string Name { get; set; } = "";
-        public string FieldName { get; set; } = "";
-        public string Caption { get; set; } = "";
+        string fieldName = "", caption = ""; RepositoryItem edit;
+        public string FieldName { get => fieldName; set { fieldName = value ?? ""; Changed(); } }
+        public string Caption { get => caption; set { caption = value ?? ""; Changed(); } }
         public string CustomizationCaption { get; set; }
         public string ToolTip { get; set; }
         public object Tag { get; set; }
@@ -50,7 +51,7 @@ namespace DevExpress.XtraGrid.Columns
         public string UnboundExpression { get; set; }
         public FormatInfo DisplayFormat { get; } = new FormatInfo();
         public FormatInfo GroupFormat { get; } = new FormatInfo();
-        public RepositoryItem ColumnEdit { get; set; }
+        public RepositoryItem ColumnEdit { get => edit; set { edit = value; Changed(); } }
         public RepositoryItem RealColumnEdit => ColumnEdit;
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
@@ -73,24 +74,32 @@ namespace DevExpress.XtraGrid.Columns
         public ShowButtonModeEnum ShowButtonMode { get; set; }
         public ColumnImageOptions ImageOptions { get; } = new ColumnImageOptions();
         public string FilterMode { get; set; }
-        public ColumnFilterInfo FilterInfo { get; set; } = new ColumnFilterInfo();
+        ColumnFilterInfo filterInfo = new ColumnFilterInfo();
+        public ColumnFilterInfo FilterInfo { get => filterInfo; set { filterInfo = value ?? new ColumnFilterInfo(); View?.RefreshData(); } }
         public bool ReadOnly => OptionsColumn.ReadOnly;
         public Type ColumnType => View?.ColumnType(this) ?? typeof(object);
         public string GetCaption() => string.IsNullOrEmpty(Caption) ? FieldName : Caption;
         public string GetTextCaption() => GetCaption();
         public void BestFit() { }
-        public void ClearFilter() { }
+        public void ClearFilter() => FilterInfo = null;
         public int GetBestWidth() => Width;
-        void Changed() => View?.LayoutChanged();
+        void Changed() => View?.ColumnsChanged();
         public override string ToString() => GetCaption();
     }
     public class ColumnImageOptions { public StringAlignment Alignment { get; set; } public Size SvgImageSize { get; set; } public Image Image { get; set; } public int ImageIndex { get; set; } = -1; }
-    public class ColumnFilterInfo { public string FilterString { get; set; } = ""; }
+    public enum ColumnFilterType { None, Value, Custom, AutoFilter }
+    public class ColumnFilterInfo
+    {
+        public ColumnFilterInfo() { }
+        public ColumnFilterInfo(string filterString) { FilterString = filterString ?? ""; Type = ColumnFilterType.Custom; }
+        public ColumnFilterInfo(ColumnFilterType type, object value, string filterString, string displayText) { Type = type; Value = value; FilterString = filterString ?? ""; DisplayText = displayText; }
+        public ColumnFilterType Type { get; } public object Value { get; } public string FilterString { get; } = ""; public string DisplayText { get; }
+    }
 
     public class GridColumnSummaryItemCollection : List<GridSummaryItem>
     {
         readonly GridColumn col; internal GridColumnSummaryItemCollection(GridColumn c) { col = c; }
-        public new void Add(GridSummaryItem i) { if (string.IsNullOrEmpty(i.FieldName)) i.FieldName = col.FieldName; base.Add(i); }
+        public new void Add(GridSummaryItem i) { if (string.IsNullOrEmpty(i.FieldName)) i.FieldName = col.FieldName; i.Owner = col; base.Add(i); }
         public GridColumnSummaryItem Add(SummaryItemType type) { var i = new GridColumnSummaryItem(type, col.FieldName, ""); Add(i); return i; }
         public GridColumnSummaryItem Add(SummaryItemType type, string field, string format) { var i = new GridColumnSummaryItem(type, field, format); Add(i); return i; }
         public void AddRange(GridSummaryItem[] items) { foreach (var i in items) Add(i); }
@@ -103,14 +112,14 @@ namespace DevExpress.XtraGrid.Columns
         public GridColumn this[string field] => ColumnByFieldName(field) ?? ColumnByName(field);
         public GridColumn ColumnByFieldName(string f) => this.FirstOrDefault(c => string.Equals(c.FieldName, f, StringComparison.OrdinalIgnoreCase));
         public GridColumn ColumnByName(string n) => this.FirstOrDefault(c => string.Equals(c.Name, n, StringComparison.OrdinalIgnoreCase));
-        public new void Add(GridColumn c) { c.View = view; base.Add(c); view.LayoutChanged(); }
+        public new void Add(GridColumn c) { c.View = view; base.Add(c); view.ColumnsChanged(); }
         public GridColumn Add() { var c = view.NewColumn(); Add(c); return c; }
-        public void AddRange(GridColumn[] cols) { foreach (var c in cols) { c.View = view; base.Add(c); } view.LayoutChanged(); }
+        public void AddRange(GridColumn[] cols) { foreach (var c in cols) { c.View = view; base.Add(c); } view.ColumnsChanged(); }
         public GridColumn AddField(string field) { var c = view.NewColumn(); c.FieldName = field; c.Name = "col" + field; Add(c); return c; }
         public GridColumn AddVisible(string field) { var c = AddField(field); c.Visible = true; return c; }
         public GridColumn AddVisible(string field, string caption) { var c = AddVisible(field); c.Caption = caption; return c; }
-        public new void Remove(GridColumn c) { base.Remove(c); view.LayoutChanged(); }
-        public new void Clear() { base.Clear(); view.LayoutChanged(); }
+        public new void Remove(GridColumn c) { base.Remove(c); view.ColumnsChanged(); }
+        public new void Clear() { base.Clear(); view.ColumnsChanged(); }
     }
 
     public class GridColumnSortInfo
@@ -365,9 +374,9 @@ namespace DevExpress.XtraGrid.Views.BandedGrid
     {
         readonly BandedGridView view; readonly GridBand parent;
         internal GridBandCollection(BandedGridView v, GridBand p) { view = v; parent = p; }
-        public new void Add(GridBand b) { b.ParentBand = parent; base.Add(b); view?.LayoutChanged(); }
+        public new void Add(GridBand b) { b.ParentBand = parent; base.Add(b); view?.ColumnsChanged(); }
         public GridBand AddBand(string caption) { var b = new GridBand { Caption = caption }; Add(b); return b; }
-        public void AddRange(GridBand[] bands) { foreach (var b in bands) { b.ParentBand = parent; base.Add(b); } view?.LayoutChanged(); }
+        public void AddRange(GridBand[] bands) { foreach (var b in bands) { b.ParentBand = parent; base.Add(b); } view?.ColumnsChanged(); }
         public GridBand this[string name] => this.FirstOrDefault(b => b.Name == name || b.Caption == name);
         public int VisibleBandCount => this.Count(b => b.Visible);
     }
