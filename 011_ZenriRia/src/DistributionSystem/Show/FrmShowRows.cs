@@ -105,8 +105,9 @@ WHERE f.TypeNo = @TypeNo AND f.FinancYear = @FinancYear AND f.FactNo = @FactNo";
     {
         public FrmShowActivePromotion() : base("جوایز فعال") { }
         protected override string Sql => @"DECLARE @CurDate VARCHAR(10) = (SELECT dbo.SDate(GETDATE()));
-SELECT ph.PromotionID, ph.PromotionName, ph.StartDate, ph.EndDate FROM dbo.S_PromotionHeader ph
-WHERE ph.Status = 1 AND @CurDate BETWEEN ph.StartDate AND ph.EndDate ORDER BY ph.PromotionID";
+SELECT ph.PromotionID, ph.PromotionName, ph.SupplierID, d.DetailAccDesc AS SupplierName, ph.StartDate, ph.EndDate
+FROM dbo.S_PromotionHeader ph LEFT OUTER JOIN dbo.A_DetailAccIdent d ON d.DetailAccCode = ph.SupplierID
+WHERE ph.PromotionStatus = 1 AND @CurDate BETWEEN ph.StartDate AND ph.EndDate ORDER BY ph.PromotionID";
         protected override SqlParameter[] Parameters => new SqlParameter[0];
     }
 
@@ -115,9 +116,10 @@ WHERE ph.Status = 1 AND @CurDate BETWEEN ph.StartDate AND ph.EndDate ORDER BY ph
     {
         public FrmShowSalesLimited() : base("کالاهای سهمیه بندی شده") { }
         protected override string Sql => @"DECLARE @CurDate VARCHAR(10) = (SELECT dbo.SDate(GETDATE()));
-SELECT l.LimitID, l.StartDate, l.EndDate, d.GoodCode, g.GoodName, d.Amount FROM dbo.S_SalesLimitation l
-INNER JOIN dbo.S_SalesLimitationDetails d ON d.LimitID = l.LimitID LEFT OUTER JOIN dbo.Good g ON g.GoodCode = d.GoodCode
-WHERE l.Status = 1 AND @CurDate BETWEEN l.StartDate AND l.EndDate ORDER BY l.LimitID";
+SELECT l.LimitID, l.StartDate, l.EndDate, l.LimitAmount,
+(CASE l.LimitType WHEN 1 THEN N'سطر فاکتور' WHEN 2 THEN N'روزانه' WHEN 3 THEN N'ماهیانه' WHEN 4 THEN N'سرجمع بازه' ELSE '' END) AS LimitTypeDesc, sg.GoodCode, g.GoodName
+FROM dbo.S_SalesLimitation l INNER JOIN dbo.S_SaleLimitationGoodCode sg ON sg.LimitID = l.LimitID LEFT OUTER JOIN dbo.Good g ON g.GoodCode = sg.GoodCode
+WHERE l.LimitStatus = 1 AND @CurDate BETWEEN l.StartDate AND l.EndDate ORDER BY l.LimitID";
         protected override SqlParameter[] Parameters => new SqlParameter[0];
     }
 
@@ -144,9 +146,9 @@ WHERE d.DetailAccCode = @DetailCode1";
         public string RDNo { get; set; }
         public int idRD { get; set; }
         public FrmRptStockDocDetails() : base("جزئیات حواله") { }
-        protected override string Sql => @"SELECT g.GoodCode, gg.GoodName, CAST(g.Amount AS bigint) AS Amount, b.BatchNo, h.StrDate
+        protected override string Sql => @"SELECT g.GoodCode, gg.GoodName, g.BatchNo, g.BatchYear, b.batchDsc, CAST(g.Amount AS bigint) AS Amount, h.StrDate
 FROM dbo.GoodRecDlv g INNER JOIN dbo.GoodRecDlvH h ON h.idRD = g.idRD INNER JOIN dbo.Good gg ON gg.GoodCode = g.GoodCode
-LEFT OUTER JOIN dbo.G_GoodBatch b ON b.BatchID = g.BatchID WHERE g.idRD = @idRD";
+LEFT OUTER JOIN dbo.G_GoodBatch b ON b.batchNo = g.BatchNo AND b.FinancYear = g.BatchYear AND b.GoodCode = g.GoodCode WHERE g.idRD = @idRD";
         protected override SqlParameter[] Parameters => new[] { P("@idRD", idRD) };
         protected override string Info => TypeName + " " + RDNo + "   مرکز: " + DSID + " " + DSName;
     }
