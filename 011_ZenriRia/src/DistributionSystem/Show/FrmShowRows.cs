@@ -123,15 +123,14 @@ WHERE l.LimitStatus = 1 AND @CurDate BETWEEN l.StartDate AND l.EndDate ORDER BY 
         protected override SqlParameter[] Parameters => new SqlParameter[0];
     }
 
-    // A customer's account, credit and open balance.
+    // A customer's account, contact details and sales total.
     public class FrmCustomerInfo : FrmShowRows
     {
         public string DetailCode1 { get; set; }
         public FrmCustomerInfo() : base("اطلاعات مشتری") { }
-        protected override string Sql => @"SELECT d.DetailAccCode, d.DetailAccDesc, p.Spec15 AS NationalCode, p.Spec37 AS GLN, c.Credit,
-(SELECT SUM(CASE f.TypeNo WHEN 12 THEN 1 ELSE -1 END * (f.Amount * f.Fee + f.AddPercent - f.RedPercent)) FROM dbo.FactV f WHERE f.DetailCode1 = d.DetailAccCode) AS SalesTotal
-FROM dbo.A_DetailAccIdent d LEFT OUTER JOIN dbo.CompanyPersonIdent p ON p.DetailAccCode = d.DetailAccCode
-LEFT OUTER JOIN (SELECT DetailCode, SUM(Credit) AS Credit FROM dbo.GoodCredit GROUP BY DetailCode) c ON c.DetailCode = d.DetailAccCode
+        protected override string Sql => @"SELECT d.DetailAccCode, d.DetailAccDesc, c.Manager, c.EconomicCode, c.Address, c.Tel, c.Mobile, c.Spec15 AS NationalCode, c.Spec37 AS GLN,
+(SELECT SUM(CASE f.TypeNo WHEN 12 THEN 1 ELSE -1 END * (f.Amount * f.Fee + f.AddPercent - f.RedPercent)) FROM dbo.FactV f WHERE f.TypeNo IN (12, 13) AND f.DetailCode1 = d.DetailAccCode) AS SalesTotal
+FROM dbo.A_DetailAccIdent d LEFT OUTER JOIN dbo.CompanyPersonIdent c ON c.CompanyCode = d.DetailAccCode
 WHERE d.DetailAccCode = @DetailCode1";
         protected override SqlParameter[] Parameters => new[] { P("@DetailCode1", DetailCode1) };
     }

@@ -1,0 +1,219 @@
+-- Distribution system (011_ZenriRia, 003_ZenriRiaBiz, 001_AcountExplorer): its own tables, the date functions its queries call, and the status procedures of bans and quotas.
+CREATE FUNCTION dbo.SDateN (@D datetime)
+RETURNS int
+AS
+BEGIN
+    RETURN DATEDIFF(day, '19710320', @D)
+END
+GO
+CREATE FUNCTION dbo.SDate (@D datetime)
+RETURNS nvarchar(10)
+AS
+BEGIN
+    RETURN dbo.NtoD(dbo.SDateN(@D))
+END
+GO
+CREATE TABLE Idm_SupplyChain_TTAC_Receiving_Logs (
+    idRD bigint NOT NULL,
+    DateTimeCreated datetime NULL,
+    ResponseMessage nvarchar(max) NULL,
+    FinancYear int NULL,
+    TypeNo int NULL,
+    EventId nvarchar(50) NULL,
+    ResponseResult int NULL
+)
+GO
+CREATE TABLE Idm_SupplyChain_TTAC_Factor_Logs (
+    TypeNo int NOT NULL,
+    FinancYear nvarchar(5) NOT NULL,
+    FactNo int NOT NULL,
+    DateTimeCreated datetime NULL,
+    ResponseMessage nvarchar(max) NULL,
+    ResponseResult int NULL
+)
+GO
+CREATE TABLE R_ClearBank (
+    Code nvarchar(2) NOT NULL,
+    BankName nvarchar(100) NOT NULL PRIMARY KEY,
+    ReckBank_FK int NOT NULL
+)
+GO
+CREATE TABLE R_BankAccount (
+    DetailAccCode int NOT NULL PRIMARY KEY,
+    AccountNo nvarchar(20) NULL,
+    BranchCode nvarchar(6) NULL
+)
+GO
+CREATE TABLE S_PromotionPermisionPGroup (
+    PGroupID int NOT NULL PRIMARY KEY,
+    PGroupName nvarchar(100) NOT NULL,
+    PClassID int NOT NULL,
+    PGroupDesc nvarchar(200) NULL
+)
+GO
+CREATE TABLE S_PromotionHeader (
+    PromotionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PromotionName nvarchar(200) NULL,
+    SupplierID int NULL,
+    StartDate nvarchar(10) NULL,
+    EndDate nvarchar(10) NULL,
+    PromotionStatus int NULL,
+    RegDate nvarchar(10) NULL,
+    RegLogDate nvarchar(20) NULL,
+    OkLogDate nvarchar(20) NULL,
+    CancelLogDate nvarchar(20) NULL,
+    UserRegID int NULL,
+    UserOkID int NULL,
+    UserCancelID int NULL
+)
+GO
+CREATE TABLE S_ProhibitGoodSale (
+    GoodCode nvarchar(20) NOT NULL,
+    StartDate nvarchar(10) NOT NULL,
+    EndDate nvarchar(10) NOT NULL,
+    StatusID int NOT NULL,
+    UserLog int NULL,
+    TimeLog nvarchar(8) NULL,
+    DateLog nvarchar(10) NULL,
+    UserCancelLog int NULL,
+    TimeCancelLog nvarchar(8) NULL,
+    DateCancelLog nvarchar(10) NULL,
+    PCode nvarchar(20) NOT NULL,
+    PGroupID int NOT NULL,
+    Description nvarchar(500) NULL
+)
+GO
+CREATE TABLE S_ProhibitGoodRet (
+    GoodCode nvarchar(20) NOT NULL,
+    StartDate nvarchar(10) NOT NULL,
+    EndDate nvarchar(10) NOT NULL,
+    StatusID int NOT NULL,
+    UserLog int NULL,
+    TimeLog nvarchar(8) NULL,
+    DateLog nvarchar(10) NULL,
+    UserCancelLog int NULL,
+    TimeCancelLog nvarchar(8) NULL,
+    DateCancelLog nvarchar(10) NULL,
+    PCode nvarchar(20) NOT NULL,
+    PGroupID int NOT NULL,
+    Description nvarchar(500) NULL
+)
+GO
+CREATE TABLE S_SalesLimitation (
+    LimitID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    StartDate nvarchar(10) NOT NULL,
+    EndDate nvarchar(10) NOT NULL,
+    LimitAmount decimal(18, 2) NULL,
+    LimitType int NULL,
+    LimitStatus int NULL,
+    UserCode int NULL
+)
+GO
+CREATE TABLE S_SaleLimitationGoodCode (
+    LimitID int NOT NULL,
+    GoodCode nvarchar(20) NOT NULL
+)
+GO
+CREATE TABLE S_SalesLimitationDetails (
+    LimitID int NOT NULL,
+    PCode nvarchar(20) NOT NULL,
+    PGroupID int NOT NULL
+)
+GO
+CREATE TABLE GoodCreditH (
+    AId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FromDate int NOT NULL,
+    ToDate int NOT NULL
+)
+GO
+CREATE TABLE GoodCredit (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AId int NOT NULL,
+    GoodCode nvarchar(20) NOT NULL,
+    gaward int NULL,
+    saward int NULL
+)
+GO
+CREATE TABLE BGoodCreditH (
+    AId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FromDate int NOT NULL,
+    ToDate int NOT NULL
+)
+GO
+CREATE TABLE BGoodCredit (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AId int NOT NULL,
+    GoodCode nvarchar(20) NOT NULL,
+    gaward int NULL
+)
+GO
+-- Cancels an active ban (StatusID 1 -> 2) or brings a cancelled one back (2 -> 1); a ban is not brought back over another active ban of the same good and party.
+CREATE PROCEDURE S_Cancel_ProhibitGoodSale
+    @ErrorMessage nvarchar(300) OUTPUT, @StatusID int, @GoodCode nvarchar(20), @OK int OUTPUT, @StartDate nvarchar(10), @PCode nvarchar(20), @UserCode nvarchar(20)
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF @StatusID = 2 AND EXISTS (SELECT 1 FROM S_ProhibitGoodSale WHERE GoodCode = @GoodCode AND PCode = @PCode AND StatusID = 1 AND StartDate <> @StartDate)
+    BEGIN
+        SET @ErrorMessage = N'برای این کالا و مشمول، ممنوعیت فعال دیگری ثبت شده است'
+        RETURN
+    END
+    UPDATE S_ProhibitGoodSale
+    SET StatusID = CASE @StatusID WHEN 1 THEN 2 ELSE 1 END,
+        UserCancelLog = CAST(@UserCode AS int), DateCancelLog = dbo.SDate(GETDATE()), TimeCancelLog = CONVERT(varchar(8), GETDATE(), 108)
+    WHERE GoodCode = @GoodCode AND StartDate = @StartDate AND PCode = @PCode AND StatusID = @StatusID
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'ممنوعیت مورد نظر یافت نشد'
+    ELSE
+        SET @OK = 1
+END
+GO
+CREATE PROCEDURE S_Cancel_ProhibitGoodRet
+    @ErrorMessage nvarchar(300) OUTPUT, @StatusID int, @GoodCode nvarchar(20), @OK int OUTPUT, @StartDate nvarchar(10), @PCode nvarchar(20), @UserCode nvarchar(20)
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF @StatusID = 2 AND EXISTS (SELECT 1 FROM S_ProhibitGoodRet WHERE GoodCode = @GoodCode AND PCode = @PCode AND StatusID = 1 AND StartDate <> @StartDate)
+    BEGIN
+        SET @ErrorMessage = N'برای این کالا و مشمول، ممنوعیت فعال دیگری ثبت شده است'
+        RETURN
+    END
+    UPDATE S_ProhibitGoodRet
+    SET StatusID = CASE @StatusID WHEN 1 THEN 2 ELSE 1 END,
+        UserCancelLog = CAST(@UserCode AS int), DateCancelLog = dbo.SDate(GETDATE()), TimeCancelLog = CONVERT(varchar(8), GETDATE(), 108)
+    WHERE GoodCode = @GoodCode AND StartDate = @StartDate AND PCode = @PCode AND StatusID = @StatusID
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'ممنوعیت مورد نظر یافت نشد'
+    ELSE
+        SET @OK = 1
+END
+GO
+-- Quota status: 1 active, 2 inactive.
+CREATE PROCEDURE S_Cancel_LimitationGoodSale
+    @ErrorMessage nvarchar(300) OUTPUT, @LimitID int, @UserCode nvarchar(20), @OK int OUTPUT
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    UPDATE S_SalesLimitation SET LimitStatus = 2, UserCode = CAST(@UserCode AS int) WHERE LimitID = @LimitID AND LimitStatus = 1
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'سهمیه فعالی با این شماره یافت نشد'
+    ELSE
+        SET @OK = 1
+END
+GO
+CREATE PROCEDURE S_Active_LimitationGoodSale
+    @ErrorMessage nvarchar(300) OUTPUT, @LimitID int, @UserCode nvarchar(20), @OK int OUTPUT
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    UPDATE S_SalesLimitation SET LimitStatus = 1, UserCode = CAST(@UserCode AS int) WHERE LimitID = @LimitID AND LimitStatus = 2
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'سهمیه غیر فعالی با این شماره یافت نشد'
+    ELSE
+        SET @OK = 1
+END
+GO
