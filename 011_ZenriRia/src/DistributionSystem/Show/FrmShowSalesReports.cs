@@ -16,8 +16,8 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
         protected FrmShowTotallSupplierDetailOverProd(string title) : base(title) { }
         protected override string Sql => "SELECT " + GroupBy + @", CAST(SUM(CASE f.TypeNo WHEN 12 THEN f.Amount ELSE 0 END) AS bigint) AS Amount, CAST(SUM(CASE f.TypeNo WHEN 13 THEN -f.Amount ELSE 0 END) AS bigint) AS RetAmount,
 SUM(CASE f.TypeNo WHEN 12 THEN 1 ELSE -1 END * (f.Amount * f.Fee + f.AddPercent - f.RedPercent)) AS Price
-FROM dbo.FactV f INNER JOIN dbo.Good g ON g.GoodCode = f.GoodCode LEFT OUTER JOIN dbo.Inventory i ON i.InvCode = f.InvCode
-WHERE f.TypeNo IN (12, 13) AND f.FinancYear = @FinancYear AND g.Capacity = @SupplierID AND f.StrDate BETWEEN @StartDate AND @EndDate
+FROM dbo.FactV f INNER JOIN dbo.Good g ON g.GoodCode = f.GoodCode INNER JOIN dbo.GoodGroup t2 ON g.GId = t2.GId LEFT OUTER JOIN dbo.Inventory i ON i.InvCode = f.InvCode
+WHERE f.TypeNo IN (12, 13) AND f.FinancYear = @FinancYear AND t2.Capacity = @SupplierID AND f.StrDate BETWEEN @StartDate AND @EndDate
 GROUP BY " + GroupBy + " ORDER BY " + GroupBy;
         protected override SqlParameter[] Parameters => new[] { P("@FinancYear", FinanceYear), P("@SupplierID", SupplierID), P("@StartDate", StartDate), P("@EndDate", EndDate) };
         protected override string Info => "تامین کننده: " + SupplierID + "   از " + StartDate + " تا " + EndDate;
