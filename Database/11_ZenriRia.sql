@@ -67,6 +67,18 @@ CREATE TABLE S_PromotionHeader (
     UserCancelID int NULL
 )
 GO
+CREATE TABLE S_CustomerDenyToPromotion (
+    RegID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CustomerID int NOT NULL,
+    OpStatus int NOT NULL,
+    UserIDOk int NULL,
+    UserIDCancel int NULL,
+    LogDateOk nvarchar(10) NULL,
+    LogDateCancel nvarchar(10) NULL,
+    LogTimeOk nvarchar(8) NULL,
+    LogTimeCancel nvarchar(8) NULL
+)
+GO
 CREATE TABLE S_ProhibitGoodSale (
     GoodCode nvarchar(20) NOT NULL,
     StartDate nvarchar(10) NOT NULL,
@@ -213,6 +225,55 @@ BEGIN
     UPDATE S_SalesLimitation SET LimitStatus = 1, UserCode = CAST(@UserCode AS int) WHERE LimitID = @LimitID AND LimitStatus = 2
     IF @@ROWCOUNT = 0
         SET @ErrorMessage = N'سهمیه غیر فعالی با این شماره یافت نشد'
+    ELSE
+        SET @OK = 1
+END
+GO
+-- Promotion status: 1 approved (active), 2 cancelled; a cancelled promotion is not approved again.
+CREATE PROCEDURE S_Ins_PromotionStatus
+    @PromotionID int, @PromotionStatus int, @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @UserCode int
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF @PromotionStatus = 1 AND EXISTS (SELECT 1 FROM S_PromotionHeader WHERE PromotionID = @PromotionID AND PromotionStatus = 2)
+    BEGIN
+        SET @ErrorMessage = N'بخشنامه ابطال شده قابل تایید نیست'
+        RETURN
+    END
+    IF @PromotionStatus = 1
+        UPDATE S_PromotionHeader SET PromotionStatus = 1, UserOkID = @UserCode, OkLogDate = dbo.SDate(GETDATE()) + ' ' + CONVERT(varchar(8), GETDATE(), 108) WHERE PromotionID = @PromotionID
+    ELSE
+        UPDATE S_PromotionHeader SET PromotionStatus = @PromotionStatus, UserCancelID = @UserCode, CancelLogDate = dbo.SDate(GETDATE()) + ' ' + CONVERT(varchar(8), GETDATE(), 108) WHERE PromotionID = @PromotionID
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'بخشنامه یافت نشد'
+    ELSE
+        SET @OK = 1
+END
+GO
+-- OpStatus 1 bars the customer from prizes (a new log row); 2 lifts the bar of row @RegID.
+CREATE PROCEDURE S_Op_CustomerDenyToPromotion
+    @RegID int, @CustomerID int, @OpStatus int, @OK int OUTPUT, @UserCode int, @ErrorMessage nvarchar(300) OUTPUT
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF @OpStatus = 1
+    BEGIN
+        IF EXISTS (SELECT 1 FROM S_CustomerDenyToPromotion WHERE CustomerID = @CustomerID AND OpStatus = 1)
+        BEGIN
+            SET @ErrorMessage = N'این مشتری هم اکنون از دریافت جایزه ممنوع است'
+            RETURN
+        END
+        INSERT INTO S_CustomerDenyToPromotion (CustomerID, OpStatus, UserIDOk, LogDateOk, LogTimeOk)
+        VALUES (@CustomerID, 1, @UserCode, dbo.SDate(GETDATE()), CONVERT(varchar(8), GETDATE(), 108))
+        SET @OK = 1
+        RETURN
+    END
+    UPDATE S_CustomerDenyToPromotion SET OpStatus = @OpStatus, UserIDCancel = @UserCode, LogDateCancel = dbo.SDate(GETDATE()), LogTimeCancel = CONVERT(varchar(8), GETDATE(), 108)
+    WHERE RegID = @RegID AND CustomerID = @CustomerID AND OpStatus = 1
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'ممنوعیت فعالی برای این مشتری یافت نشد'
     ELSE
         SET @OK = 1
 END
