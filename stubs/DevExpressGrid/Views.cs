@@ -170,7 +170,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         // ---- data
         internal IList List { get { EnsureRows(); return list; } }
-        internal void DataChanged(bool rebind) { if (rebind) Unwatch(); dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
+        internal void DataChanged(bool rebind) { if (rebind) { Unwatch(); focused = InvalidRowHandle; } dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
         void Unwatch() { if (watched != null) watched.ListChanged -= OnListChanged; watched = null; list = null; }
         void OnListChanged(object s, ListChangedEventArgs e)
         {
@@ -197,6 +197,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (!dirty || syncing) return;
             syncing = true;
+            int before = focused; var beforeItem = list != null && before >= 0 && before < rows.Count && rows[before] < list.Count ? list[rows[before]] : null;
             try
             {
                 dirty = false;
@@ -204,9 +205,11 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (list != null && props == null) props = ListBindingHelper.GetListItemProperties(list);
                 if (list != null && Columns.Count == 0 && OptionsBehavior.AutoPopulateColumns) PopulateColumns();
                 BuildRows();
+                if (beforeItem != null && list != null) { int h = rows.IndexOf(list.IndexOf(beforeItem)); if (h >= 0) focused = h; }
             }
             finally { syncing = false; }
             SyncGrid();
+            if (focused != before) FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(before, focused));
         }
         void BuildRows()
         {
@@ -661,6 +664,11 @@ namespace DevExpress.XtraGrid.Views.Base
                         DataGridViewColumn dc = IsCheck(c) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
                         dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                         if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
+                        var ap = c.AppearanceCell;
+                        if (!ap.BackColor.IsEmpty) dc.DefaultCellStyle.BackColor = ap.BackColor;
+                        if (!ap.ForeColor.IsEmpty) dc.DefaultCellStyle.ForeColor = ap.ForeColor;
+                        if (ap.Options.UseFont) dc.DefaultCellStyle.Font = ap.Font;
+                        if (ap.TextOptions.HAlignment != HorzAlignment.Default) dc.DefaultCellStyle.Alignment = ap.TextOptions.HAlignment == HorzAlignment.Center ? DataGridViewContentAlignment.MiddleCenter : ap.TextOptions.HAlignment == HorzAlignment.Far ? DataGridViewContentAlignment.MiddleRight : DataGridViewContentAlignment.MiddleLeft;
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
                         t.Columns.Add(dc);
                     }
@@ -680,7 +688,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 GridControl.Table.EnterMovesNext = this is Views.Grid.GridView nv && nv.OptionsNavigation.EnterMoveNextColumn;
                 var full = !OptionsBehavior.Editable || OptionsSelection.MultiSelect && OptionsSelection.MultiSelectMode != Views.Grid.GridMultiSelectMode.CellSelect;
                 t.SelectionMode = full ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.RowHeaderSelect;
-                GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || findText.Length > 0;
+                GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || OptionsView.ShowAutoFilterRow || findText.Length > 0 || GridControl.FindBox.Focused;
             }
             finally { showing = false; }
             SyncFooter();
