@@ -29,7 +29,7 @@ namespace C1.Win.C1FlexGrid
     public enum DropModeEnum { None, Manual, Automatic }
     public enum DragModeEnum { Manual, Automatic, AutomaticCopy, AutomaticMove }
     public enum ClipboardCopyModeEnum { None, DataOnly, DataAndColumnHeaders, DataAndRowHeaders, DataAndAllHeaders }
-    public enum ShowSortPositionEnum { None, Auto, Left, Right, Top, Bottom }
+    public enum ShowSortPositionEnum { None, Auto, Left, Right, Top, Bottom, False = None }
     public enum TextAlignEnum { LeftTop, LeftCenter, LeftBottom, CenterTop, CenterCenter, CenterBottom, RightTop, RightCenter, RightBottom, GeneralTop, GeneralCenter, GeneralBottom }
     [Flags] public enum TreeStyleFlags { None = 0, Lines = 1, Symbols = 2, ButtonBar = 4, Leaf = 8, Complete = 3, Simple = 3, CompleteLeaf = 11, SimpleLeaf = 11 }
     [Flags] public enum ScrollFlags { None = 0, DelayedScroll = 1, ScrollByRowColumn = 2, AlwaysVisible = 4, ShowScrollTips = 8 }

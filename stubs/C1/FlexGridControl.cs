@@ -1205,5 +1205,5 @@ namespace C1.Win.C1FlexGrid
 
 namespace C1.Win.C1FlexGrid.Util.BaseControls
 {
-    public enum BorderStyleEnum { None, FixedSingle, Fixed3D, XpThemes, Light3D, Raised, Inset, Flat, Single, Solid, FixedShadow }
+    public enum BorderStyleEnum { None, FixedSingle, Fixed3D, XpThemes, Light3D, Raised, Inset, Flat, Single, Solid, FixedShadow, Default, Static }
 }
