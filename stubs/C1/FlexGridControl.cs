@@ -21,7 +21,7 @@ namespace C1.Win.C1FlexGrid
         int row = -1, col = -1, rowSel = -1, colSel = -1;
         readonly VScrollBar vsb = new VScrollBar { Visible = false };
         readonly HScrollBar hsb = new HScrollBar { Visible = false };
-        Control editor; int editRow = -1, editCol = -1; bool redraw = true, dirty = true, binding;
+        Control editor; bool ownEditor; int editRow = -1, editCol = -1; bool redraw = true, dirty = true, binding;
         readonly List<int> vRows = new List<int>(), vCols = new List<int>();
         readonly List<int[]> lRows = new List<int[]>(), lCols = new List<int[]>();
         string search = ""; DateTime searchTime;
@@ -63,13 +63,24 @@ namespace C1.Win.C1FlexGrid
             set
             {
                 if (view != null) view.ListChanged -= View_ListChanged;
-                dataSource = value;
-                view = value as DataView ?? (value as DataTable)?.DefaultView ?? (value as BindingSource)?.List as DataView;
-                if (view == null && value is DataSet ds && ds.Tables.Count > 0) view = (string.IsNullOrEmpty(dataMember) ? ds.Tables[0] : ds.Tables[dataMember]).DefaultView;
-                if (view == null && value is BindingSource bs && bs.DataSource is DataTable bt) view = bt.DefaultView;
-                if (view != null) view.ListChanged += View_ListChanged;
+                if (dataSource is BindingSource ob) ob.ListChanged -= Source_ListChanged;
+                dataSource = value; view = null;
+                if (value is BindingSource bs) bs.ListChanged += Source_ListChanged;
+                Hook();
                 Rebind(true);
             }
+        }
+        void Hook()
+        {
+            var value = dataSource;
+            view = value as DataView ?? (value as DataTable)?.DefaultView ?? (value as BindingSource)?.List as DataView;
+            if (view == null && value is DataSet ds && ds.Tables.Count > 0) view = (string.IsNullOrEmpty(dataMember) ? ds.Tables[0] : ds.Tables[dataMember]).DefaultView;
+            if (view != null && !(value is BindingSource)) view.ListChanged += View_ListChanged;
+        }
+        void Source_ListChanged(object sender, ListChangedEventArgs e)
+        {
+            var old = view; Hook();
+            if (old != view) { if (!binding) Rebind(true); } else View_ListChanged(sender, e);
         }
         public string DataMember { get => dataMember; set { dataMember = value; if (dataSource is DataSet) DataSource = dataSource; } }
         public bool AutoGenerateColumns { get; set; } = true;
@@ -249,9 +260,9 @@ namespace C1.Win.C1FlexGrid
         }
         bool FitsRows(int from, int to) { int h = DataH - FixedH; for (int k = from; k <= to; k++) h -= rows[vRows[k]].HeightDisplay; return h >= 0; }
         bool FitsCols(int from, int to) { int w = DataW - FixedW; for (int k = from; k <= to; k++) w -= cols[vCols[k]].WidthDisplay; return w >= 0; }
-        public int TopRow { get { Arrange(); return vRows.Count > 0 ? vRows[Math.Min(vsb.Value, vRows.Count - 1)] : -1; } set { int k = vRows.IndexOf(value); if (k >= 0) { Arrange(); vsb.Value = Math.Min(k, Math.Max(0, vsb.Maximum - vsb.LargeChange + 1)); Invalidate(); } } }
+        public int TopRow { get { Arrange(); return vRows.Count > 0 ? vRows[Math.Min(vsb.Value, vRows.Count - 1)] : -1; } set { Arrange(); int k = vRows.IndexOf(value); if (k >= 0) { vsb.Value = Math.Min(k, Math.Max(0, vsb.Maximum - vsb.LargeChange + 1)); Invalidate(); } } }
         public int BottomRow { get { Arrange(); return lRows.Count > 0 ? lRows[lRows.Count - 1][0] : -1; } }
-        public int LeftCol { get { Arrange(); return vCols.Count > 0 ? vCols[Math.Min(hsb.Value, vCols.Count - 1)] : -1; } set { int k = vCols.IndexOf(value); if (k >= 0) { hsb.Value = Math.Min(k, hsb.Maximum); Invalidate(); } } }
+        public int LeftCol { get { Arrange(); return vCols.Count > 0 ? vCols[Math.Min(hsb.Value, vCols.Count - 1)] : -1; } set { Arrange(); int k = vCols.IndexOf(value); if (k >= 0) { hsb.Value = Math.Min(k, Math.Max(0, hsb.Maximum - hsb.LargeChange + 1)); Invalidate(); } } }
         public int RightCol { get { Arrange(); return lCols.Count > 0 ? lCols[lCols.Count - 1][0] : -1; } }
         public int MouseRow { get; private set; } = -1;
         public int MouseCol { get; private set; } = -1;
@@ -425,7 +436,7 @@ namespace C1.Win.C1FlexGrid
             }
             if (s.BackColor.IsEmpty) s.BackColor = BackColor;
             if (s.ForeColor.IsEmpty) s.ForeColor = ForeColor;
-            if (s.Font == null) s.Font = R.isNode && r >= rows.Fixed ? new Font(Font, FontStyle.Bold) : Font;
+            if (s.Font == null) s.Font = R.isNode && r >= rows.Fixed ? Bold : Font;
             return s;
         }
         protected override void OnPaint(PaintEventArgs e)
@@ -450,6 +461,17 @@ namespace C1.Win.C1FlexGrid
                         st = oe.Style ?? st; text = oe.Text;
                     }
                     PaintCell(g, r, c, rc, st, text, DrawCellFlags.All);
+                }
+            if (ShowErrors && (GetRowErrorInfo != null || GetCellErrorInfo != null))
+                foreach (var lr in lRows)
+                {
+                    if (lr[0] < rows.Fixed || lCols.Count == 0) continue;
+                    var re = new GetErrorInfoEventArgs(lr[0], -1); GetRowErrorInfo?.Invoke(this, re);
+                    var text = re.ErrorText;
+                    if (string.IsNullOrEmpty(text) && GetCellErrorInfo != null) foreach (var lc in lCols) { var ce = new GetErrorInfoEventArgs(lr[0], lc[0]); GetCellErrorInfo(this, ce); if (!string.IsNullOrEmpty(ce.ErrorText)) { text = ce.ErrorText; break; } }
+                    if (string.IsNullOrEmpty(text)) continue;
+                    var rc = Mirror(lCols[0][1], lr[1], lCols[0][2], lr[2]);
+                    TextRenderer.DrawText(g, "!", Bold, rc, Color.Red, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
                 }
             if (Focused && row >= 0 && col >= 0 && FocusRect != FocusRectEnum.None && editor == null)
             {
@@ -490,16 +512,29 @@ namespace C1.Win.C1FlexGrid
             f |= h == 1 ? TextFormatFlags.HorizontalCenter : h == 2 ? TextFormatFlags.Right : TextFormatFlags.Left;
             TextRenderer.DrawText(g, text, st.Font, inner, st.ForeColor, f);
         }
+        Font bold;
+        Font Bold => bold != null && bold.FontFamily.Equals(Font.FontFamily) && bold.Size == Font.Size ? bold : (bold = new Font(Font, FontStyle.Bold));
         protected override void OnResize(EventArgs e) { base.OnResize(e); FinishEditing(); Invalidate(); }
         protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); Invalidate(); }
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Invalidate(); }
         protected override void OnLostFocus(EventArgs e) { base.OnLostFocus(e); Invalidate(); }
 
         // ---- mouse and keys
-        bool mouseSelecting;
+        bool mouseSelecting, sizingCursor; int sizingCol = -1, sizingX, sizingW; Cursor oldCursor;
+        int ColBorderAt(int x, int y)
+        {
+            if (AllowResizing == AllowResizingEnum.None || AllowResizing == AllowResizingEnum.Rows || AllowResizing == AllowResizingEnum.RowsUniform) return -1;
+            Arrange();
+            if (lRows.Count == 0 || rows.Fixed == 0 || y >= FixedH) return -1;
+            foreach (var lc in lCols) { var rc = Mirror(lc[1], 0, lc[2], 1); int edge = Rtl ? rc.Left : rc.Right; if (Math.Abs(x - edge) <= 3 && cols[lc[0]].AllowResizing) return lc[0]; }
+            return -1;
+        }
         protected override void OnMouseDown(MouseEventArgs e)
         {
             if (editor == null) Focus();
+            var hm = HitTest(e.X, e.Y); MouseRow = hm.Row; MouseCol = hm.Column;
+            sizingCol = e.Button == MouseButtons.Left ? ColBorderAt(e.X, e.Y) : -1;
+            if (sizingCol >= 0) { sizingX = e.X; sizingW = cols[sizingCol].WidthDisplay; return; }
             base.OnMouseDown(e);
             var h = HitTest(e.X, e.Y); if (h.Row < 0 || h.Column < 0) return;
             var bm = new RowColEventArgs(h.Row, h.Column); BeforeMouseDown?.Invoke(this, bm); if (bm.Cancel) return;
@@ -533,12 +568,15 @@ namespace C1.Win.C1FlexGrid
         }
         protected override void OnMouseMove(MouseEventArgs e)
         {
+            if (sizingCol >= 0) { cols[sizingCol].Width = Math.Max(4, sizingW + (Rtl ? sizingX - e.X : e.X - sizingX)); return; }
+            bool edge = ColBorderAt(e.X, e.Y) >= 0;
+            if (edge != sizingCursor) { sizingCursor = edge; if (edge) { oldCursor = Cursor; Cursor = Cursors.VSplit; } else Cursor = oldCursor; }
             base.OnMouseMove(e);
             var h = HitTest(e.X, e.Y); MouseRow = h.Row; MouseCol = h.Column;
             if (mouseSelecting && e.Button == MouseButtons.Left && h.Row >= rows.Fixed && h.Column >= cols.Fixed && (h.Row != rowSel || h.Column != colSel) && SelectionMode != SelectionModeEnum.Cell)
                 Select(row, col, h.Row, h.Column, false);
         }
-        protected override void OnMouseUp(MouseEventArgs e) { mouseSelecting = false; base.OnMouseUp(e); }
+        protected override void OnMouseUp(MouseEventArgs e) { mouseSelecting = false; if (sizingCol >= 0) { sizingCol = -1; return; } base.OnMouseUp(e); }
         protected override void OnMouseWheel(MouseEventArgs e)
         {
             base.OnMouseWheel(e);
@@ -565,7 +603,7 @@ namespace C1.Win.C1FlexGrid
             switch (e.KeyCode)
             {
                 case Keys.Up: rs = NextRow(rs, -1); break;
-                case Keys.Down: rs = NextRow(rs, 1); break;
+                case Keys.Down: if (AllowAddNew && AllowEditing && !ext && rs == vRows.LastOrDefault() && !AddNewRow()) return; rs = NextRow(rs, 1); break;
                 case Keys.Left: cs = NextCol(cs, Rtl ? 1 : -1); break;
                 case Keys.Right: cs = NextCol(cs, Rtl ? -1 : 1); break;
                 case Keys.PageUp: rs = NextRow(rs, -Math.Max(1, lRows.Count - rows.Fixed - 1)); break;
@@ -576,13 +614,24 @@ namespace C1.Win.C1FlexGrid
                 case Keys.Tab: if (KeyActionTab == KeyActionEnum.None) return; cs = NextCol(cs, e.Shift ? -1 : 1); ext = false; break;
                 case Keys.F2: StartEditing(row, col); e.Handled = true; return;
                 case Keys.Space: if (GetCellCheck(row, col) != CheckEnum.None) { ToggleCheck(row, col); e.Handled = true; } return;
-                case Keys.Delete: if (AllowDelete && row >= rows.Fixed) { DeleteRow(row); e.Handled = true; } return;
+                case Keys.Delete:
+                    var sel = Selection; var m = SelectionMode;
+                    bool whole = m == SelectionModeEnum.Row || m == SelectionModeEnum.RowRange || m == SelectionModeEnum.ListBox || (sel.LeftCol <= cols.Fixed && sel.RightCol >= cols.Count - 1);
+                    if (AllowDelete && row >= rows.Fixed && whole) { for (int k = sel.BottomRow; k >= Math.Max(rows.Fixed, sel.TopRow); k--) DeleteRow(k); e.Handled = true; }
+                    return;
                 case Keys.C: if (e.Control && AutoClipboard) { Clipboard.SetText(Selection.Clip); e.Handled = true; } return;
                 case Keys.V: if (e.Control && AutoClipboard && AllowEditing && Clipboard.ContainsText()) { var s = Selection; s.Clip = Clipboard.GetText(); e.Handled = true; } return;
                 default: return;
             }
             e.Handled = true;
             if (ext) Select(row, col, rs, cs, true); else Select(rs, cs);
+        }
+        bool AddNewRow()
+        {
+            var e = new RowColEventArgs(rows.Count, col); BeforeAddRow?.Invoke(this, e); if (e.Cancel) return false;
+            if (view != null) { var dr = view.Table.NewRow(); view.Table.Rows.Add(dr); } else rows.Add();
+            Arrange(); AfterAddRow?.Invoke(this, new RowColEventArgs(rows.Count - 1, col));
+            return true;
         }
         void DeleteRow(int r)
         {
@@ -649,7 +698,7 @@ namespace C1.Win.C1FlexGrid
             if (r != row || c != col) Select(r, c);
             var be = new RowColEventArgs(r, c); BeforeEdit?.Invoke(this, be); if (be.Cancel) return false;
             var list = ComboListOf(r, c);
-            Control ed = GetCellStyle(r, c)?.Editor ?? cols[c].Editor;
+            Control ed = GetCellStyle(r, c)?.Editor ?? cols[c].Editor; ownEditor = ed == null;
             if (ed == null && !string.IsNullOrEmpty(list) && list != "...")
             {
                 var cb = new ComboBox { DropDownStyle = list.StartsWith("|") ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList };
@@ -666,7 +715,7 @@ namespace C1.Win.C1FlexGrid
             ShowCell(r, c);
             var rc = GetCellRect(r, c); ed.Bounds = new Rectangle(rc.X + 1, rc.Y + 2, rc.Width - 2, rc.Height - 3);
             ed.KeyDown += Editor_KeyDown; ed.KeyPress += Editor_KeyPress; ed.KeyUp += Editor_KeyUp; ed.TextChanged += Editor_TextChanged; ed.Leave += Editor_Leave;
-            Controls.Add(ed); ed.Visible = true; ed.BringToFront();
+            if (ed.Parent != this) Controls.Add(ed); ed.Visible = true; ed.BringToFront();
             StartEdit?.Invoke(this, new RowColEventArgs(r, c));
             SetupEditor?.Invoke(this, new RowColEventArgs(r, c));
             if (editor == null) return false;
@@ -694,7 +743,7 @@ namespace C1.Win.C1FlexGrid
         }
         void Editor_KeyUp(object sender, KeyEventArgs e) { if (editor == null) return; var ke = new KeyEditEventArgs(editRow, editCol, e.KeyData); KeyUpEdit?.Invoke(this, ke); e.Handled = ke.Handled; }
         void Editor_TextChanged(object sender, EventArgs e) => ChangeEdit?.Invoke(this, EventArgs.Empty);
-        void Editor_Leave(object sender, EventArgs e) { if (editor != null && !finishing) FinishEditing(false); }
+        void Editor_Leave(object sender, EventArgs e) { if (editor != null && !finishing && !FinishEditing(false)) FinishEditing(true); }
         bool finishing;
         public bool FinishEditing() => FinishEditing(false);
         public bool FinishEditing(bool cancel)
@@ -713,8 +762,8 @@ namespace C1.Win.C1FlexGrid
                 }
                 editor = null; editRow = editCol = -1;
                 ed.KeyDown -= Editor_KeyDown; ed.KeyPress -= Editor_KeyPress; ed.KeyUp -= Editor_KeyUp; ed.TextChanged -= Editor_TextChanged; ed.Leave -= Editor_Leave;
-                bool had = ed.Focused; Controls.Remove(ed); if (had) Focus();
-                if (!(ed is TextBox && (cols[c].Editor == null))) { } else ed.Dispose();
+                bool had = ed.ContainsFocus; ed.Visible = false; if (had) Focus();
+                if (ownEditor) { Controls.Remove(ed); ed.Dispose(); }
                 LeaveEdit?.Invoke(this, new RowColEventArgs(r, c));
                 if (!cancel) AfterEdit?.Invoke(this, new RowColEventArgs(r, c));
                 Invalidate();
@@ -902,12 +951,13 @@ namespace C1.Win.C1FlexGrid
         readonly List<Tuple<Row, SubtotalEventArgs>> pending = new List<Tuple<Row, SubtotalEventArgs>>();
         internal void ApplyOutline()
         {
-            var hideBelow = int.MaxValue;
-            for (int i = rows.Fixed; i < rows.Count; i++)
+            bool below = SubtotalPosition == SubtotalPositionEnum.BelowData;
+            var hide = int.MaxValue;
+            for (int k = rows.Fixed; k < rows.Count; k++)
             {
-                var R = rows[i];
-                if (R.isNode) { if (R.level <= hideBelow) { R.outlineHidden = false; hideBelow = R.collapsed ? R.level : int.MaxValue; } else R.outlineHidden = true; }
-                else R.outlineHidden = hideBelow != int.MaxValue;
+                var R = rows[below ? rows.Count - 1 - k + rows.Fixed : k];
+                if (R.isNode) { if (R.level <= hide) { R.outlineHidden = false; hide = R.collapsed ? R.level : int.MaxValue; } else R.outlineHidden = true; }
+                else R.outlineHidden = hide != int.MaxValue;
             }
             Changed();
         }
