@@ -36,7 +36,7 @@ Public Module Pub1
     Public SystemID As Integer
     Public MySubSystemDevCode As Integer
 
-    Public curDate As String = ""
+    Public Property curDate As String = ""
     Public curDateN As Integer
     Public CurYear As String = ""
     Public ABranch As New DataTable

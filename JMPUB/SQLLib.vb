@@ -200,12 +200,13 @@ Public Module SQLLib
     End Function
 
 #Region "Error stack"
-    Public Sub PushErr(ByVal ErrMsg As String, Optional ByVal Errlevel As Integer = 0)
+    Public Function PushErr(ByVal ErrMsg As String, Optional ByVal Errlevel As Integer = 0) As Boolean
         If ErrCount > UBound(ErrorList) Then ReDim Preserve ErrorList(ErrCount * 2)
         ErrorList(ErrCount).ERmsg = ErrMsg
         ErrorList(ErrCount).Ernum = Errlevel
         ErrCount += 1
-    End Sub
+        Return True
+    End Function
 
     ' Index in ErrorList of the error taken off the stack, -1 when it is empty.
     Public Function PopErr() As Integer

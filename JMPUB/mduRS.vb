@@ -1,6 +1,9 @@
 ' mduRS: key-filter modes, report id, form centering and small record helpers.
 Public Module mduRS
-    Public Const SQLErrType As Integer = -1
+    Public Enum SQLErrType
+        No_Error = 0
+        Invalid = -1
+    End Enum
     Public ReportId_ As Long
     Public TaxTableStatus As Integer
 
@@ -88,7 +91,7 @@ Public Module mduRS
     End Function
 
     ' Fills Rec with the rows of the SQL.
-    Public Sub prcRecordset(ByRef Rec As DataTable, ByVal SQLstr As String)
-        Rec = SQLLib.SelectX(SQLstr)
+    Public Sub prcRecordset(ByRef Rec As DataView, ByVal SQLstr As String)
+        Rec = SQLLib.SelectX(SQLstr).DefaultView
     End Sub
 End Module

@@ -57,6 +57,7 @@ namespace DevExpress.Utils
         public Image Image { get; set; }
         public AppearanceOptions Options { get; } = new AppearanceOptions();
         public TextOptions TextOptions { get; } = new TextOptions();
+        public TextOptions GetTextOptions() => TextOptions;
         public string Name { get; set; }
         public SizeF CalcDefaultTextSize() => CalcDefaultTextSize(null);
         public SizeF CalcDefaultTextSize(Graphics g) => TextRenderer.MeasureText("Wg", Font);
@@ -64,6 +65,12 @@ namespace DevExpress.Utils
     }
 
     public class SerializableAppearanceObject : AppearanceObject { }
+
+    public class DXMouseEventArgs : MouseEventArgs
+    {
+        public DXMouseEventArgs(MouseButtons button, int clicks, int x, int y, int delta) : base(button, clicks, x, y, delta) { }
+        public bool Handled { get; set; }
+    }
 
     public class FormatInfo
     {
