@@ -69,6 +69,7 @@ class Engine
             Exec("PRAGMA foreign_keys=ON");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
+            Exec("CREATE TABLE IF NOT EXISTS __params (routine TEXT COLLATE NOCASE, name TEXT, ord INTEGER, type TEXT, output INTEGER)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
         }
@@ -129,6 +130,7 @@ class Engine
             Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"tempdb_sysobjects\" AS SELECT name, 'U' AS xtype, 'U' AS type, rowid AS id, rowid AS object_id FROM sqlite_temp_master WHERE type = 'table'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_parameters\" AS SELECT 'dbo' AS SPECIFIC_SCHEMA, routine AS SPECIFIC_NAME, ord AS ORDINAL_POSITION, CASE output WHEN 1 THEN 'INOUT' ELSE 'IN' END AS PARAMETER_MODE, name AS PARAMETER_NAME, type AS DATA_TYPE FROM main.__params");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
     }
 
@@ -911,6 +913,13 @@ class Engine
         var kind = what.StartsWith("PROC") ? "P" : what == "TRIGGER" ? "TR" : ParseRoutine(Lexer.Lex(body)).Kind;
         if (!alter && RoutineKind(name) != null) throw new SqlError(2714, $"There is already an object named '{name}' in the database.");
         Scalar("INSERT OR REPLACE INTO main.__procs (name, kind, body) VALUES (@n, @k, @b)", ("@n", name), ("@k", kind), ("@b", body));
+        Scalar("DELETE FROM main.__params WHERE routine = @n", ("@n", name));
+        if (kind != "TR")
+        {
+            var ps = ParseRoutine(Lexer.Lex(body)).Params;
+            for (int k = 0; k < ps.Count; k++)
+                Scalar("INSERT INTO main.__params VALUES (@r, @n, @o, @t, @x)", ("@r", name), ("@n", ps[k].name), ("@o", k + 1), ("@t", ps[k].type.Split('(')[0].Trim().ToLowerInvariant()), ("@x", ps[k].output ? 1 : 0));
+        }
     }
 
     // CREATE TABLE column list in SQLite's terms: IDENTITY becomes INTEGER PRIMARY KEY AUTOINCREMENT, text compares as SQL Server does.
@@ -1037,6 +1046,7 @@ class Engine
                 {
                     if (RoutineKind(nm) == null && !ifExists) throw new SqlError(3701, $"Cannot drop the procedure '{nm}', because it does not exist or you do not have permission.");
                     Scalar("DELETE FROM main.__procs WHERE name = @n", ("@n", nm));
+                    Scalar("DELETE FROM main.__params WHERE routine = @n", ("@n", nm));
                 }
                 else if (what == "INDEX") Exec($"DROP INDEX IF EXISTS {Translator.Quote(nm)}");
                 else
