@@ -219,9 +219,6 @@ Public Module SQLLib
         ErrCount = 0
         MoreErrors = 0
     End Sub
-    Public Sub err_cls()
-        ClearErrors()
-    End Sub
 
     ' Pushes the SQL errors held by the error object; False when it holds none.
     Public Function CheckAdoErr(ByVal ErrObj As ErrObject, Optional ByVal Errlevel As Integer = 0, Optional ByVal ShowMsg As Boolean = True) As Boolean

@@ -7,6 +7,20 @@ Public Module Tools
         Return Value
     End Function
 
+    ' Clears the error stack; the VB error stays for the handler's message.
+    Public Sub err_cls()
+        SQLLib.ClearErrors()
+    End Sub
+
+    ' The digits of a value: "12 عدد" gives "12".
+    Public Function numOnly(ByVal Value As Object) As String
+        Return New String(DateConvert.Digits(CStr(NullCheck(Value, ""))).Where(Function(C) C >= "0"c And C <= "9"c).ToArray)
+    End Function
+
+    Public Function isCapsLockON() As Boolean
+        Return Control.IsKeyLocked(Keys.CapsLock)
+    End Function
+
 #Region "Number formats"
     Private Function Fmt(ByVal Value As Object, ByVal Pattern As String) As String
         Dim S As String = UnFmt(If(IsNothing(Value) OrElse IsDBNull(Value), "", Value.ToString))
