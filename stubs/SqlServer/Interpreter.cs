@@ -69,6 +69,7 @@ class Engine
             Exec("PRAGMA foreign_keys=ON");
             Exec("CREATE TABLE IF NOT EXISTS __procs (name TEXT PRIMARY KEY COLLATE NOCASE, kind TEXT, body TEXT, disabled INTEGER DEFAULT 0)");
             Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
+            Exec("CREATE TABLE IF NOT EXISTS __objdates (name TEXT PRIMARY KEY COLLATE NOCASE, created TEXT, modified TEXT, definition TEXT)");
             Exec("CREATE TABLE IF NOT EXISTS __params (routine TEXT COLLATE NOCASE, name TEXT, ord INTEGER, type TEXT, output INTEGER)");
             SysViews();
             if (fresh && !(db.ToLowerInvariant() is "master" or "tempdb" or "model" or "msdb")) RunSchema();
@@ -115,7 +116,7 @@ class Engine
 
     void SysViews()
     {
-        const string objs = "SELECT name, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, rowid AS id, rowid AS object_id, 1 AS uid, 1 AS schema_id FROM main.sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' AND name NOT LIKE '!_!_%' ESCAPE '!' UNION ALL SELECT name, kind, kind, 1000000 + rowid, 1000000 + rowid, 1, 1 FROM main.__procs";
+        const string objs = "SELECT m.name, CASE m.type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS xtype, CASE m.type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END AS type, m.rowid AS id, m.rowid AS object_id, 1 AS uid, 1 AS schema_id, d.created AS create_date, d.modified AS modify_date, 0 AS is_ms_shipped FROM main.sqlite_master m LEFT JOIN main.__objdates d ON d.name = m.name WHERE m.type IN ('table','view') AND m.name NOT LIKE 'sqlite%' AND m.name NOT LIKE '!_!_%' ESCAPE '!' UNION ALL SELECT p.name, kind, kind, 1000000 + p.rowid, 1000000 + p.rowid, 1, 1, d.created, d.modified, 0 FROM main.__procs p LEFT JOIN main.__objdates d ON d.name = p.name";
         const string cols = "SELECT m.name AS TABLE_NAME, 'dbo' AS TABLE_SCHEMA, p.name AS COLUMN_NAME, p.cid + 1 AS ORDINAL_POSITION, replace(lower(CASE WHEN instr(p.type, '(') > 0 THEN substr(p.type, 1, instr(p.type, '(') - 1) ELSE p.type END), 'integer', 'int') AS DATA_TYPE, CASE p.\"notnull\" WHEN 1 THEN 'NO' ELSE 'YES' END AS IS_NULLABLE, m.rowid AS object_id, m.rowid AS id, p.name AS name, p.cid + 1 AS column_id, CASE WHEN lower(p.type) LIKE '%char%(max)%' THEN -1 WHEN lower(p.type) LIKE '%char%(%' THEN CAST(substr(p.type, instr(p.type, '(') + 1) AS INTEGER) END AS CHARACTER_MAXIMUM_LENGTH, CASE WHEN lower(p.type) LIKE 'decimal(%' OR lower(p.type) LIKE 'numeric(%' THEN CAST(substr(p.type, instr(p.type, '(') + 1) AS INTEGER) WHEN lower(p.type) IN ('int', 'integer') THEN 10 WHEN lower(p.type) = 'bigint' THEN 19 WHEN lower(p.type) = 'smallint' THEN 5 WHEN lower(p.type) = 'tinyint' THEN 3 WHEN lower(p.type) = 'float' THEN 53 END AS NUMERIC_PRECISION, CASE WHEN instr(p.type, ',') > 0 THEN CAST(substr(p.type, instr(p.type, ',') + 1) AS INTEGER) WHEN lower(p.type) IN ('int', 'integer', 'bigint', 'smallint', 'tinyint', 'decimal', 'numeric') THEN 0 END AS NUMERIC_SCALE FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type IN ('table','view')";
         Exec($"CREATE TEMP VIEW IF NOT EXISTS sysobjects AS {objs}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_objects\" AS SELECT * FROM sysobjects");
@@ -130,6 +131,7 @@ class Engine
             Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"tempdb_sysobjects\" AS SELECT name, 'U' AS xtype, 'U' AS type, rowid AS id, rowid AS object_id FROM sqlite_temp_master WHERE type = 'table'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_sql_modules\" AS SELECT o.id AS object_id, d.definition AS definition FROM sysobjects o JOIN main.__objdates d ON d.name = o.name WHERE o.xtype IN ('V','P','FN','IF','TF','TR')");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_identity_columns\" AS SELECT m.rowid AS object_id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND p.pk = 1 AND m.sql LIKE '%AUTOINCREMENT%'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_parameters\" AS SELECT 'dbo' AS SPECIFIC_SCHEMA, routine AS SPECIFIC_NAME, ord AS ORDINAL_POSITION, CASE output WHEN 1 THEN 'INOUT' ELSE 'IN' END AS PARAMETER_MODE, name AS PARAMETER_NAME, type AS DATA_TYPE FROM main.__params");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
@@ -890,6 +892,14 @@ class Engine
         }
     }
 
+    // sys.objects' create/modify dates and sys.sql_modules' text (an ALTER is kept as the CREATE it leaves behind).
+    void Stamp(string name, List<Tok> t, Stmt s)
+    {
+        var def = string.Join(" ", t.Skip(s.A).Take(s.B - s.A).Select(x => x.ToString()));
+        if (t[s.A].Is("ALTER")) def = "CREATE" + def[5..];
+        Scalar("INSERT INTO main.__objdates VALUES (@n, @d, @d, @t) ON CONFLICT(name) DO UPDATE SET modified = @d, definition = @t", ("@n", name), ("@d", Conv.DateStr(DateTime.Now)), ("@t", def));
+    }
+
     void CreateRoutine(Stmt s)
     {
         var t = s.T; int i = s.A;
@@ -902,6 +912,7 @@ class Engine
             var q = tr.Query(t, j + 1, s.B);
             if (alter) Exec($"DROP VIEW IF EXISTS {Translator.Quote(name)}");
             Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
+            Stamp(name, t, s);
             Scalar("DELETE FROM main.__viewtypes WHERE view = @v", ("@v", name));
             if (!q.Star && q.Hints.Count > 0)
             {
@@ -915,6 +926,7 @@ class Engine
         if (!alter && RoutineKind(name) != null) throw new SqlError(2714, $"There is already an object named '{name}' in the database.");
         Scalar("INSERT OR REPLACE INTO main.__procs (name, kind, body) VALUES (@n, @k, @b)", ("@n", name), ("@k", kind), ("@b", body));
         Scalar("DELETE FROM main.__params WHERE routine = @n", ("@n", name));
+        Stamp(name, t, s);
         if (kind != "TR")
         {
             var ps = ParseRoutine(Lexer.Lex(body)).Params;
@@ -1048,6 +1060,7 @@ class Engine
                     if (RoutineKind(nm) == null && !ifExists) throw new SqlError(3701, $"Cannot drop the procedure '{nm}', because it does not exist or you do not have permission.");
                     Scalar("DELETE FROM main.__procs WHERE name = @n", ("@n", nm));
                     Scalar("DELETE FROM main.__params WHERE routine = @n", ("@n", nm));
+                    Scalar("DELETE FROM main.__objdates WHERE name = @n", ("@n", nm));
                 }
                 else if (what == "INDEX") Exec($"DROP INDEX IF EXISTS {Translator.Quote(nm)}");
                 else
@@ -1055,6 +1068,7 @@ class Engine
                     if (nm.StartsWith("#")) ifExists = true;
                     try { Exec($"DROP {what} {(ifExists ? "IF EXISTS " : "")}{(nm.StartsWith("#") ? "temp." : "")}{Translator.Quote(nm)}"); }
                     catch (SqliteException e) { throw Map(e, "DROP " + nm); }
+                    finally { if (!nm.StartsWith("#")) Scalar("DELETE FROM main.__objdates WHERE name = @n", ("@n", nm)); }
                 }
             }
             return;
@@ -1295,6 +1309,7 @@ class Engine
         F("tsql_square", a => a[0] == null ? null : Conv.ToDouble(a[0]) * Conv.ToDouble(a[0]));
         F("tsql_sign", a => a[0] == null ? null : (long)Math.Sign(Conv.ToDouble(a[0])));
         F("tsql_dbname", a => DbName, false);
+        F("tsql_schema", a => "dbo");
         F("tsql_user", a => User, false);
         F("tsql_host", a => Environment.MachineName, false);
         F("tsql_app", a => "", false);

@@ -145,7 +145,7 @@ class Translator
         ["upper"] = "tsql_upper", ["lower"] = "tsql_lower", ["nchar"] = "char", ["char"] = "char", ["ascii"] = "unicode", ["space"] = "tsql_space",
         ["replicate"] = "tsql_replicate", ["str"] = "tsql_str", ["stuff"] = "tsql_stuff", ["reverse"] = "tsql_reverse", ["year"] = "tsql_year", ["month"] = "tsql_month",
         ["day"] = "tsql_day", ["newid"] = "tsql_newid", ["isnumeric"] = "tsql_isnumeric", ["isdate"] = "tsql_isdate", ["round"] = "tsql_round", ["ceiling"] = "tsql_ceiling",
-        ["floor"] = "tsql_floor", ["power"] = "tsql_power", ["sqrt"] = "tsql_sqrt", ["sign"] = "tsql_sign", ["db_name"] = "tsql_dbname", ["object_id"] = "tsql_object_id",
+        ["floor"] = "tsql_floor", ["power"] = "tsql_power", ["sqrt"] = "tsql_sqrt", ["sign"] = "tsql_sign", ["db_name"] = "tsql_dbname", ["schema_name"] = "tsql_schema", ["object_id"] = "tsql_object_id",
         ["user_name"] = "tsql_user", ["suser_sname"] = "tsql_user", ["suser_name"] = "tsql_user", ["host_name"] = "tsql_host", ["app_name"] = "tsql_app",
         ["scope_identity"] = "last_insert_rowid", ["ident_current"] = "tsql_ident_current", ["concat"] = "tsql_concat", ["count_big"] = "count",
         ["error_message"] = "tsql_error_message", ["error_number"] = "tsql_error_number", ["error_severity"] = "tsql_error_severity", ["error_state"] = "tsql_error_state",
