@@ -16,7 +16,7 @@ Partial Friend Class FrmInsurTable
     End Function
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
         If UserAcR.IsWrite = False Then
-            Call JMPUB.Message.eMsg(NoAccessW, MsgBoxStyle.OkOnly)
+            Call JMPUB.Message.eMsg(NoAccessWrite, MsgBoxStyle.OkOnly)
         Else
             On Error GoTo return_catch
             Dim tran As SqlTransaction
@@ -139,7 +139,7 @@ return_catch:
         On Error GoTo return_catch
         Dim St As String
         If UserAcR.IsWrite = False Then
-            Call JMPUB.Message.eMsg(NoAccessW, MsgBoxStyle.OkOnly)
+            Call JMPUB.Message.eMsg(NoAccessWrite, MsgBoxStyle.OkOnly)
         Else
             On Error GoTo return_catch
             Dim tran As SqlTransaction

@@ -361,7 +361,7 @@ Partial Friend Class FrmPersonelId
             MsgBox("عمليات ثبت انجام نشد.")
         End If
         FillCombos()
-        SetState(State.View)
+        SetState(4)
     End Sub
 
 End Class

@@ -13,7 +13,7 @@ Partial Friend Class frmSalaryOrder
         Dim Y As String
         Dim M As String
         Dim res As Long
-        If Not IsWrite Then
+        If Not UserAcR.IsWrite Then
             eMsg(enmMssg.IsNotWrite, MsgBoxStyle.OkOnly)
             Exit Sub
         End If

@@ -1,10 +1,10 @@
 Option Strict Off
 Option Explicit On
-Imports TALRANEX
-Imports TALRANEX.Pub1
-Imports TALRANEX.Tools
-Imports TALRANEX.SQLLib
-Imports TALRANEX.Message
+Imports JMPUB
+Imports JMPUB.Pub1
+Imports JMPUB.Tools
+Imports JMPUB.SQLLib
+Imports JMPUB.Message
 Friend Class frmDelAdvance
     Inherits DevExpress.XtraEditors.XtraForm
 	

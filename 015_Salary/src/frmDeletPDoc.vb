@@ -131,7 +131,7 @@ Friend Class frmDeletPDoc
         cboDelType.SelectedIndex = 0
         lblRandom.Text = ""
         System.Windows.Forms.Application.DoEvents()
-        Randomize(Timer)
+        Randomize(DateAndTime.Timer)
         ' Fix(Rnd() * 10000000) is 0 to 9999999, and Mod 10000 keeps four digits, padded to
         ' "0000". For example, Rnd = 0.5 gives 5000000 + 9562 = 5009562, which shows as "9562".
         lblRandom.Text = VB6.Format(((Fix(Rnd() * 10000000) + 9562) Mod 10000), "0000")

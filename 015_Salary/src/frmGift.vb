@@ -1,4 +1,4 @@
-Imports TALRANEX.Pub1
+Imports JMPUB.Pub1
 
 
 Friend Class frmGift
@@ -24,14 +24,14 @@ Friend Class frmGift
         ' Modifier keys sit above bit 16, so the quotient is 1 for Shift, 2 for Control and 4 for
         ' Alt.
         Dim Shift As Short = eventArgs.KeyData \ &H10000
-        TALRANEX.Tools.MoveHandle(KeyCode)
+        JMPUB.Tools.MoveHandle(KeyCode)
     End Sub
     Private Sub frmGift_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim X, angahe, tf As DataTable
 
-        UserAcR = TALRANEX.UserAccess.AccessRight(CShort(MyUserCode), objConnect.SystemCode, 840)
+        UserAcR = JMPUB.UserAccess.AccessRight(CShort(MyUserCode), objConnect.SystemCode, 840)
 
-        TALRANEX.Tools.CntFrm(Me)
+        JMPUB.Tools.CntFrm(Me)
 
         EmpType.Items.Add((" رسمي"))
         EmpType.Items.Add(("قراردادي"))
@@ -54,7 +54,7 @@ Friend Class frmGift
         Moonth.Items.Add(("اسفند"))
 
         yeeaar.Text = CurYear
-        X = TALRANEX.SQLLib.UseX("P_Constant")
+        X = JMPUB.SQLLib.UseX("P_Constant")
         If X.Rows.Count > 0 Then
             yeeaar.Text = X.Rows(0)("CYear")
         Else
@@ -68,9 +68,9 @@ Friend Class frmGift
         On Error Resume Next
         System.Windows.Forms.Application.DoEvents()
 
-        angahe = TALRANEX.SQLLib.UseX("P_Constant")
-        MaxTax.Text = TALRANEX.Tools.NullCheck(angahe.Rows(0)("NTaxYearGift"))
-        MaxGift.Text = TALRANEX.Tools.NullCheck(angahe.Rows(0)("MaxYearGift"))
+        angahe = JMPUB.SQLLib.UseX("P_Constant")
+        MaxTax.Text = JMPUB.Tools.NullCheck(angahe.Rows(0)("NTaxYearGift"))
+        MaxGift.Text = JMPUB.Tools.NullCheck(angahe.Rows(0)("MaxYearGift"))
 
         ' The payment type comes only from GiftPayType: 0 is independent and 1 is with the
         ' payslip. The options are disabled, so the user cannot change it.
@@ -101,11 +101,11 @@ Friend Class frmGift
         On Error GoTo MyError
 
         If Not UserAcR.IsWrite Then
-            TALRANEX.Message.eMsg(TALRANEX.Message.enmMssg.AccessDenied)
+            JMPUB.Message.eMsg(JMPUB.Message.enmMssg.AccessDenied)
             Exit Sub
         End If
 
-        Dim x As DataTable = TALRANEX.SQLLib.SelectX(" select isnull(Max(Moonth),0) As Moonth From P_Pgift where Yeeaar= " & Str(Val(yeeaar.Text)))
+        Dim x As DataTable = JMPUB.SQLLib.SelectX(" select isnull(Max(Moonth),0) As Moonth From P_Pgift where Yeeaar= " & Str(Val(yeeaar.Text)))
 
         ' An empty P_Pgift for the year gives 0 and skips this check. If month 8 is stored, months
         ' 1 to 8 are refused and month 9 is allowed.
@@ -117,7 +117,7 @@ Friend Class frmGift
             End If
         End If
 
-        Dim y As DataTable = TALRANEX.SQLLib.SelectX(" SELECT Yeeaar,Moonth FROM dbo.P_CalcMonth")
+        Dim y As DataTable = JMPUB.SQLLib.SelectX(" SELECT Yeeaar,Moonth FROM dbo.P_CalcMonth")
         ' This asks for confirmation when payroll for the year has already run past the chosen
         ' month.
         If Val(y.Rows(0)("Yeeaar")) >= Val(yeeaar.Text) And Val(y.Rows(0)("Moonth")) > Val(Moonth.SelectedIndex + 1) Then
@@ -131,9 +131,9 @@ Friend Class frmGift
         OwnTrans = MyCn.BeginTransaction
         If Calc_Gift(ErrLevel + 1, OwnTrans) Then
             OwnTrans.Commit()
-            TALRANEX.Message.Msg(" محاسبات عيدي با موفقيت انجام شد", MsgBoxStyle.Information)
+            JMPUB.Message.Msg(" محاسبات عيدي با موفقيت انجام شد", MsgBoxStyle.Information)
         Else
-            TALRANEX.Message.Msg("محاسبات انجام نشد")
+            JMPUB.Message.Msg("محاسبات انجام نشد")
             OwnTrans.Rollback()
             GoTo SqlError
         End If
@@ -142,9 +142,9 @@ Friend Class frmGift
         m_exit.Focus()
         Exit Sub
 MyError:
-        If TALRANEX.SQLLib.CheckAdoErr(Err, ErrLevel) = False Then
-            If TALRANEX.SQLLib.CheckVBErr(ErrLevel) = False Then
-                TALRANEX.SQLLib.PushErr("CmdSave: Unknown Error! ", ErrLevel)
+        If JMPUB.SQLLib.CheckAdoErr(Err, ErrLevel) = False Then
+            If JMPUB.SQLLib.CheckVBErr(ErrLevel) = False Then
+                JMPUB.SQLLib.PushErr("CmdSave: Unknown Error! ", ErrLevel)
             End If
         End If
 SqlError:
@@ -152,7 +152,7 @@ SqlError:
             OwnTrans.Rollback()
             DoLevel = False
         End If
-        TALRANEX.SQLLib.PushErr("CmdSAve: Can't Complete The Operations!", ErrLevel)
+        JMPUB.SQLLib.PushErr("CmdSAve: Can't Complete The Operations!", ErrLevel)
         DevTools.QueryErrors()
         Cursor = System.Windows.Forms.Cursors.Default
     End Sub
@@ -174,15 +174,15 @@ SqlError:
         Optr = Str(CDbl(yeeaar.Text)) & " , " & Str(Moonth.SelectedIndex + 1) & " , " & Str(CDbl(MaxGift.Text)) & " , " & Str(CDbl(MaxTax.Text)) & " , " & Str(IIf(ChkRound.CheckState = CheckState.Checked, 1, 0)) & " , " & IIf(optPrePay.Checked, 0, IIf(OptAll.Checked, 1, 2)) & " , " & IIf(OptCalcTypeKar.Checked, 0, IIf(OptCalcTypeEmp.Checked, 1, 2)) & " , " & IIf(ChkGiftStored.Checked, "1", "0")
 
         Debug.Print(Optr)
-        If TALRANEX.SQLLib.ExecuteX("P_GI_002 " & Optr, , , , , , Owntrans) < 0 Then
+        If JMPUB.SQLLib.ExecuteX("P_GI_002 " & Optr, , , , , , Owntrans) < 0 Then
             DoLevel = False
             DevTools.QueryErrors(DoLevel)
             GoTo ErrLevel
         End If
 
-        If TALRANEX.SQLLib.SqlError < 0 Then
+        If JMPUB.SQLLib.SqlError < 0 Then
             ' Calc_Gift has no handler, so this error goes to MyError in m_Save_Click.
-            Err.Raise(TALRANEX.SQLLib.SqlError, , "Sql Error ")
+            Err.Raise(JMPUB.SQLLib.SqlError, , "Sql Error ")
         End If
 
         Calc_Gift = True

@@ -266,7 +266,7 @@ LocalError:
         Text1.Text = FolderBrowserDialogTextDBF.SelectedPath
 
         Dim strDSKpath, DSKWOR0, DSKKAR0 As String
-        If Right(FolderBrowserDialogTextDBF.SelectedPath, 1) <> "\" Then
+        If Strings.Right(FolderBrowserDialogTextDBF.SelectedPath, 1) <> "\" Then
             strDSKpath = FolderBrowserDialogTextDBF.SelectedPath & "\"
         Else
             strDSKpath = FolderBrowserDialogTextDBF.SelectedPath

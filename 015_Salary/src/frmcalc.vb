@@ -2,7 +2,7 @@ Imports VB = Microsoft.VisualBasic
 Imports System.Data.SqlClient
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraGrid.Views.Grid
-Imports TALRANEX
+Imports JMPUB
 
 Friend Class frmCalc
     Inherits DevExpress.XtraEditors.XtraForm

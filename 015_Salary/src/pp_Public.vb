@@ -13,7 +13,12 @@ Module PP_Public
     Public Const Forign_ErrNo As Integer = -2147217873
     Public OpCode_ As Short
 
-    Public BaseKind As Short
+    ' P_Base.BaseType of each list that frmBases edits (values as the other forms read them).
+    Enum BaseKindType As Short
+        Office = 1 : Title = 2 : SeparateReason = 3 : Job = 4 : CostCenter = 5 : FinalDuty = 6 : Certificate = 7
+        Bank = 9 : Arank = 14 : Education = 15 : Service = 16 : Shift = 21 : Post = 22
+    End Enum
+    Public BaseKind As BaseKindType
 
     Public Function IsKabiseh(ByRef YearNo As Short) As Boolean
         If YearNo < 1375 Then YearNo = YearNo + 1
