@@ -8,7 +8,7 @@ Partial Friend Class FrmPersonelId
         Me.Text = "مشخصات پرسنل"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.KeyPreview = True
-        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.ClientSize = New System.Drawing.Size(1080, 660)
 
         Me.Pcode = New TextBox : Me.Lname = New TextBox : Me.Fname = New TextBox : Me.DetailDesc = New TextBox
         Me.Pname = New TextBox : Me.IdNo = New TextBox : Me.BPlace = New TextBox : Me.IdPlace = New TextBox
@@ -72,19 +72,19 @@ Partial Friend Class FrmPersonelId
         Next
         m_Save.Text = "ثبت" : m_del.Text = "حذف" : m_new.Text = "جديد" : m_exit.Text = "خروج"
         CmdAddPic.Text = "تصوير..." : CmdRemPic.Text = "حذف تصوير"
-        PerImage.SizeMode = PictureBoxSizeMode.Zoom : PerImage.BorderStyle = BorderStyle.FixedSingle : PerImage.Size = New Size(110, 130)
+        PerImage.SizeMode = PictureBoxSizeMode.Zoom : PerImage.BorderStyle = BorderStyle.FixedSingle : PerImage.Size = New Size(100, 120)
 
         ' Top: code, names, photo and the buttons.
-        Dim top As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 150}
-        Me.SSFrame1 = New GroupBox With {.Size = New Size(560, 140)}
+        Dim top As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 190}
+        Me.SSFrame1 = New GroupBox With {.Size = New Size(530, 180)}
         Dim f1 As New FlowLayoutPanel With {.Dock = DockStyle.Fill}
         AddField(f1, "كد پرسنلي", Pcode) : AddField(f1, "نام", Fname) : AddField(f1, "نام خانوادگي", Lname) : AddField(f1, "شرح تفصيلي", DetailDesc)
         SSFrame1.Controls.Add(f1)
-        Me.SSFrame2 = New GroupBox With {.Size = New Size(110, 140)}
+        Me.SSFrame2 = New GroupBox With {.Size = New Size(100, 180)}
         Dim f2 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .FlowDirection = FlowDirection.TopDown}
         f2.Controls.AddRange(New Control() {m_new, m_Save, m_del, m_exit})
         SSFrame2.Controls.Add(f2)
-        Dim fPic As New FlowLayoutPanel With {.Size = New Size(230, 140), .FlowDirection = FlowDirection.TopDown}
+        Dim fPic As New FlowLayoutPanel With {.Size = New Size(110, 180), .FlowDirection = FlowDirection.TopDown}
         fPic.Controls.AddRange(New Control() {PerImage, CmdAddPic, CmdRemPic})
         top.Controls.AddRange(New Control() {SSFrame1, fPic, SSFrame2})
 
@@ -127,7 +127,7 @@ Partial Friend Class FrmPersonelId
         AddField(pg(2), "نوع ماليات", TaxType) : AddField(pg(2), "حوزه مالياتي", TaxBranch) : AddField(pg(2), "بانك", BankCode)
         AddField(pg(2), "شماره حساب", Account) : AddField(pg(2), "شماره كارت", CardNo) : AddField(pg(2), "درآمد قبلي", PayBeforeTax)
         AddField(pg(2), "تاريخ درآمد قبلي", PayBeforeTaxDate) : AddField(pg(2), "درآمد ديگر", InCome) : AddField(pg(2), "كسور ديگر", OutCome)
-        Me.GrpTax = New GroupBox With {.Text = "ماليات", .Size = New Size(520, 90)}
+        Me.GrpTax = New GroupBox With {.Text = "ماليات", .Size = New Size(540, 130)}
         Dim fTax As New FlowLayoutPanel With {.Dock = DockStyle.Fill}
         AddField(fTax, "مسكن", CmbTaxMaskan) : AddField(fTax, "وسيله نقليه", CmbTaxVehicle) : AddField(fTax, "نوع پرداخت", CmbTaxPayType) : AddField(fTax, "محل كار", CmbTaxMahaleKar)
         GrpTax.Controls.Add(fTax) : pg(2).Controls.Add(GrpTax)
@@ -167,7 +167,7 @@ Partial Friend Class FrmPersonelId
         adcPcodeNav.MoveNextItem = BindingNavigatorMoveNextItem : adcPcodeNav.MoveLastItem = BindingNavigatorMoveLastItem
         adcPcodeNav.BindingSource = adcPcodeSource : adcPcodeNav.Dock = DockStyle.Top
         Grid.MainView = GV : Grid.Dock = DockStyle.Fill
-        SplitMain.Dock = DockStyle.Fill : SplitMain.SplitterDistance = 260
+        SplitMain.Size = Me.ClientSize : SplitMain.SplitterDistance = 260 : SplitMain.Dock = DockStyle.Fill
         SplitMain.Panel1.Controls.Add(Grid) : SplitMain.Panel1.Controls.Add(adcPcodeNav)
         SplitMain.Panel2.Controls.Add(SSTab1) : SplitMain.Panel2.Controls.Add(top)
         Me.Controls.Add(SplitMain)
