@@ -12,6 +12,6 @@ Module Configure_salary
     ''' <summary>
     ''' VB array bounds are inclusive, so this holds 13 entries, indices 0 to 12.
     ''' </summary>
-    Public Amonth(12) As String
+    Public Amonth() As String = {"", "فروردين", "ارديبهشت", "خرداد", "تير", "مرداد", "شهريور", "مهر", "آبان", "آذر", "دي", "بهمن", "اسفند"}
     Public InitCall As Boolean
 End Module

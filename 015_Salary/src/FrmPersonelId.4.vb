@@ -432,7 +432,7 @@ Partial Friend Class FrmPersonelId
             txtPhonenumber.Text = Trim(NullCheck(pid.Rows(0).Item("Phonenumber"), ""))
             txtStateorg.Text = Trim(NullCheck(pid.Rows(0).Item("Stateorg"), ""))
             txtSubDepa.Text = Trim(NullCheck(pid.Rows(0).Item("SubDepa"), ""))
-            txtEmegencyphone.Text = Trim(NullCheck(pid.Rows(0).Item("Emegencyphone"), ""))
+            txtEmegencyphone.Text = Trim(NullCheck(pid.Rows(0).Item("Emergencyphone"), ""))
             Address.Text = Trim(pid.Rows(0).Item("Address"))
             ' Shoe details are read only when the flag is set. Otherwise they are blanked so the
             ' previous employee's values do not remain.
