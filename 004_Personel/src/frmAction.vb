@@ -416,7 +416,7 @@ Friend Class frmAction
         Pcode.Focus()
     End Sub
     Private Sub m_Prev_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles m_Prev.Click
-        PId.MoveNext()
+        PId.MovePrevious()
         If PId.Count > 0 Then
             Pcode.Text = PId.Current("Pcode")
             Call pcode_valid()
@@ -577,7 +577,7 @@ Friend Class frmAction
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
-        If Not Me.UserAcR.IsDel Then
+        If Not Me.UserAcR.IsRead Then
             JMPUB.Message.Msg("اجازه مشاهده نداريد")
             Exit Sub
         End If

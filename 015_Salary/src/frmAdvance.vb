@@ -74,7 +74,7 @@ Friend Class frmAdvance
 			End If
 			AstAccCred.Text = Tools.NullCheck(rsConst.Rows(0).Item("AstCredAdvance"), "")
 			
-			AstAcc = AstAccDebt.Text
+			AstAcc = AstAccCred.Text
 			temp = IsAstDet(AstAcc)
 			If temp = 1 Then
 				DetailAccCred.Text = rsConst.Rows(0).Item("DetailCredAdvance")

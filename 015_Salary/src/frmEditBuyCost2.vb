@@ -521,7 +521,7 @@ L1:
             Dim j As Short
             j = 1
             Do While j <= .Rows - 1
-                If .get_TextMatrix(j, clCode) = "" Or Not IsNumeric(.get_TextMatrix(j, clCode) = "") Or Val(.get_TextMatrix(j, clCode) = "") < 0 Then
+                If .get_TextMatrix(j, clCode) = "" Or Not IsNumeric(.get_TextMatrix(j, clCode)) Or Val(.get_TextMatrix(j, clCode)) < 0 Then
 
                     Dim strMsg As String = "لطفا كد رديف " & Str(j) & " اصلاح كنيد "
                     Msg(strMsg, MsgBoxStyle.OkOnly)

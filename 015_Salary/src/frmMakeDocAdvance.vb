@@ -157,7 +157,7 @@ ErrorHandler:
         Hourly = " Yeeaar = " & Yeeaar.Text & " And Moonth = " & Str(Moonth.SelectedIndex + 1)
         ' P_Fish voucher links are cleared before P_Doc_Insert runs within the caller's
         ' transaction.
-        sSQL = " Update P_Fish set DocYear = Null , DocNo = Null Where " & Hourly
+        sSQL = " Update P_Advance set DocYear = Null , DocNo = Null Where " & Hourly
         SQLLib.ExecuteX(sSQL, False, 200, False, True, 0, OwnTrans)
         If SQLLib.SqlError < 0 Then Err.Raise(SQLLib.SqlError, Description:=" Sql Error in update DocNo to Null  ")
 

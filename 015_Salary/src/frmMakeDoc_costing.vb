@@ -92,8 +92,8 @@ Friend Class frmMakeDoc_costing
             Answer = JMPUB.Message.Msg(MsgX, MsgBoxStyle.YesNo)
             ' 6 is the Yes result of a Yes/No message box.
             If Answer <> 6 Then Exit Sub
-            Me.FinancYear_ = Ed.Rows(0)("Yeeaar")
-            Me.TempDocNo_ = Ed.Rows(0)("DocNo")
+            Me.FinancYear_ = Ed.Rows(0)("FinancYear")
+            Me.TempDocNo_ = Ed.Rows(0)("TempDocNo")
         End If
 
         ' Disabling Save stops a second click while the voucher is being built.

@@ -255,7 +255,7 @@ Friend Class frmNCinfo
                 BaseCode.Text = pdCode_ ' code
                 BaseDesc.Text = rsNCI.Rows(0).Item("PDDesc") ' desc
                 If pdType_ = 0 Then
-                    pdtype(0).Checked = False
+                    pdtype(0).Checked = True
                 Else
                     pdtype(1).Checked = True
                 End If

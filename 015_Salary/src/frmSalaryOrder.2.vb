@@ -135,8 +135,6 @@ Partial Friend Class frmSalaryOrder
                 ' The view is aliased QR9_003 so the WHERE clause uses the same name as the
                 ' final-order query.
                 Report1.SQLQuery = "SELECT * From QR90_03 QR9_003 WHERE QR9_003.Pcode = " & Val(Pcode.Text)
-                Me.Cursor = Cursors.Default
-                Exit Sub
             End If
             Report1.Connect = objConnect.RepCon
             ' Setting Action to 1 makes the Crystal control run the report with the file,

@@ -53,7 +53,7 @@ Friend Class frmtaxtable
                 ' the year's previous table.
                 JMPUB.SQLLib.ExecuteX(" delete from P_TaxTable Where Yeeaar = " & Val(txtYeeaar.Text), False, 200, False, True, 0, MYTrns)
 
-                If Not JMPUB.SQLLib.SaveFG("P_TaxTable", vsfList, "Yeeaar", txtYeeaar.Text, "LowLimit", "UpLimit", "TaxPercent", "TaxLow", "", "", "", "", "", "", "", "", "", "", "", 1, "", "", "", True, False, "", "", 0, "", "", "", "", "", "", Nothing) Then Err.Raise(111)
+                If Not JMPUB.SQLLib.SaveFG("P_TaxTable", vsfList, "Yeeaar", txtYeeaar.Text, "LowLimit", "UpLimit", "TaxPercent", "TaxLow", "", "", "", "", "", "", "", "", "", "", "", 1, "", "", "", True, False, "", "", 0, "", "", "", "", "", "", MYTrns) Then Err.Raise(111)
             Case 0
                 JMPUB.SQLLib.ExecuteX(" delete from P_TaxTableGover Where Yeeaar = " & Val(txtYeeaar.Text), False, 200, False, True, 0, MYTrns)
 
