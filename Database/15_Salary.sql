@@ -33,19 +33,19 @@ CREATE TABLE P_Personel (
 GO
 CREATE TABLE P_PerPhoto (Pcode int NOT NULL PRIMARY KEY, Photo image NULL)
 GO
-CREATE TABLE P_PerEdu (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, idGradCode int NULL, idGradField int NULL, School nvarchar(100) NULL, EndDate nvarchar(10) NULL, Avrg float NULL)
+CREATE TABLE P_PerEdu (Pcode int NOT NULL, Roww int NOT NULL, Doc int NULL, EduField int NULL, InstName nvarchar(100) NULL, City nvarchar(50) NULL, EDateStr nvarchar(10) NULL, Avg float NULL)
 GO
-CREATE TABLE P_PerDepend (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Fname nvarchar(50) NULL, Lname nvarchar(80) NULL, IdNo nvarchar(20) NULL, Bdate nvarchar(10) NULL, Relation nvarchar(20) NULL, NationalID nvarchar(20) NULL)
+CREATE TABLE P_PerDepend (Pcode int NOT NULL, Roww int NOT NULL, FName nvarchar(50) NULL, LName nvarchar(80) NULL, Job nvarchar(50) NULL, BDateStr nvarchar(10) NULL, Relation nvarchar(20) NULL, Position nvarchar(50) NULL)
 GO
-CREATE TABLE P_PerAward (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, AwardType nvarchar(20) NULL, AwardDesc nvarchar(200) NULL, AwardDate nvarchar(10) NULL)
+CREATE TABLE P_PerAward (Pcode int NOT NULL, Roww int NOT NULL, Typee nvarchar(20) NULL, DateStr nvarchar(10) NULL, Actor nvarchar(100) NULL, Descr nvarchar(250) NULL)
 GO
-CREATE TABLE P_PerAbility (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Ability nvarchar(200) NULL, AbilityLevel nvarchar(50) NULL)
+CREATE TABLE P_PerAbility (Pcode int NOT NULL, Roww int NOT NULL, Title nvarchar(100) NULL, Ability nvarchar(100) NULL, Descr nvarchar(250) NULL)
 GO
-CREATE TABLE P_PerLang (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Lang nvarchar(50) NULL, ReadLevel nvarchar(20) NULL, WriteLevel nvarchar(20) NULL, SpeakLevel nvarchar(20) NULL)
+CREATE TABLE P_PerLang (Pcode int NOT NULL, Roww int NOT NULL, Lang nvarchar(50) NULL, Reading nvarchar(20) NULL, Writing nvarchar(20) NULL, Conv nvarchar(20) NULL)
 GO
-CREATE TABLE P_PerWork (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Company nvarchar(100) NULL, Post nvarchar(100) NULL, FromDate nvarchar(10) NULL, ToDate nvarchar(10) NULL, LeaveCause nvarchar(200) NULL)
+CREATE TABLE P_PerWork (Pcode int NOT NULL, Roww int NOT NULL, Company nvarchar(100) NULL, Position nvarchar(100) NULL, Manager nvarchar(100) NULL, City nvarchar(50) NULL, Phone nvarchar(30) NULL, FDateStr nvarchar(10) NULL, TDateStr nvarchar(10) NULL, Salary float NULL, LeaveStr nvarchar(200) NULL)
 GO
-CREATE TABLE P_PerTrain (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Course nvarchar(100) NULL, Institute nvarchar(100) NULL, Hours int NULL, EndDate nvarchar(10) NULL)
+CREATE TABLE P_PerTrain (Pcode int NOT NULL, Roww int NOT NULL, TrainDesc nvarchar(100) NULL, Trainer nvarchar(100) NULL, TrainTime nvarchar(20) NULL, FDateStr nvarchar(10) NULL, TDateStr nvarchar(10) NULL, Result nvarchar(100) NULL)
 GO
 -- One list per BaseType (PP_Public.BaseKindType): 2 order types, 3 leave causes, 4 jobs, 7 certificates, 9 banks, 14 grades, 15 study fields, 16 service routes, 21 shifts, 22 posts...
 CREATE TABLE P_Base (

@@ -144,6 +144,14 @@ Partial Friend Class FrmPersonelId
         Next
         pg(3).Controls.Add(dates)
 
+        ' Column 1 is the row number; the others are named after the fields SaveFlexG writes.
+        SetCols(fgDepend, "Roww|رديف", "FName|نام", "LName|نام خانوادگي", "Job|شغل", "BDateStr|تاريخ تولد", "Relation|نسبت", "Position|سمت")
+        SetCols(fgEdu, "Roww|رديف", "Doc|مدرك", "EduField|رشته", "InstName|موسسه", "City|شهر", "EDateStr|تاريخ اخذ", "Avg|معدل")
+        SetCols(fgTrain, "Roww|رديف", "TrainDesc|دوره", "Trainer|آموزش دهنده", "TrainTime|مدت", "FDateStr|از تاريخ", "TDateStr|تا تاريخ", "Result|نتيجه")
+        SetCols(fgWork, "Roww|رديف", "Company|شركت", "Position|سمت", "Manager|مدير", "City|شهر", "Phone|تلفن", "FDateStr|از تاريخ", "TDateStr|تا تاريخ", "Salary|حقوق", "LeaveStr|علت ترك")
+        SetCols(fgLang, "Roww|رديف", "Lang|زبان", "Reading|خواندن", "Writing|نوشتن", "Conv|مكالمه")
+        SetCols(fgAbility, "Roww|رديف", "Title|عنوان", "Ability|توانايي", "Descr|توضيحات")
+        SetCols(fgAward, "Roww|رديف", "Typee|نوع", "DateStr|تاريخ", "Actor|صادر كننده", "Descr|توضيحات")
         Dim grids() As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = {fgDepend, fgEdu, fgTrain, fgWork, fgLang, fgAbility, fgAward}
         For i As Integer = 0 To 6
             grids(i).Dock = DockStyle.Fill
@@ -171,6 +179,14 @@ Partial Friend Class FrmPersonelId
         SplitMain.Panel1.Controls.Add(Grid) : SplitMain.Panel1.Controls.Add(adcPcodeNav)
         SplitMain.Panel2.Controls.Add(SSTab1) : SplitMain.Panel2.Controls.Add(top)
         Me.Controls.Add(SplitMain)
+    End Sub
+
+    Private Sub SetCols(ByVal g As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal ParamArray cols() As String)
+        Dim info As String = "Cols:" & (cols.Length + 1) & ";Fixed:1;"
+        For i As Integer = 0 To cols.Length - 1
+            info &= (i + 1) & "{Name:""" & cols(i).Split("|"c)(0) & """;Caption:""" & cols(i).Split("|"c)(1) & """;}" & vbTab
+        Next
+        g.ColumnInfo = info : g.Rows = 1
     End Sub
 
     Private Sub SetList(ByVal c As ComboBox, ByVal valueField As String, ByVal textField As String)
