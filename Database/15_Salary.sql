@@ -165,8 +165,12 @@ CREATE VIEW P_vwSOLPRS AS
 SELECT O.*, P.Fname, P.Lname, P.idLeaveCause FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode
 WHERE O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = O.Pcode)
 GO
+-- Exist = 1 marks a stored row (frmP_Advance updates it instead of inserting).
 CREATE VIEW P_vwAdvance_v1 AS
-SELECT A.Pcode, P.Fname + ' ' + P.Lname AS PName, A.Yeeaar, A.Moonth, A.Advance, A.AstAccCred, A.DetailAccCred, A.DocNo FROM P_Advance A JOIN P_Personel P ON A.Pcode = P.Pcode
+SELECT A.Pcode, P.Fname + ' ' + P.Lname AS PName, A.DocNo, A.Advance, 0 AS Chg, 1 AS Exist, A.Yeeaar, A.Moonth, A.AstAccCred, A.DetailAccCred FROM P_Advance A JOIN P_Personel P ON A.Pcode = P.Pcode
+GO
+CREATE VIEW P_vwInsurTable AS
+SELECT T.Yeeaar, ISNULL(T.InsurTypeDesk, I.InsurDesc) AS InsurDesc, T.InsurType, T.EmpIns, T.BossIns, T.IdelIns, T.InsInCome FROM P_InsurTable T LEFT JOIN P_InsurType I ON T.InsurType = I.InsurType
 GO
 CREATE VIEW P_PGift_v1 AS
 SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
