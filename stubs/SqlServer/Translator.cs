@@ -241,6 +241,7 @@ class Translator
                     if (t.Is("INTO") && top && next != null) { cur.Into = NameText(next.T); i++; continue; }
                 }
                 if (t.Is("CURRENT_TIMESTAMP")) { pieces.Add(("tsql_getdate()", 0)); continue; }
+                if (t.Is("APPLY") && i > 0 && !ns[i - 1].Group && ns[i - 1].T.Is("CROSS")) { pieces.Add(("JOIN", 3)); continue; }
             }
             if (t.IsOp(",") && inList)
             {
@@ -261,6 +262,7 @@ class Translator
             {
                 case K.Word:
                     if (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("FROM") || ns[i - 1].T.Is("JOIN"))) cur.Sources.Add(t.V);
+                    if (t.Is("sysdatabases")) { eng.Databases(); pieces.Add(("temp.\"sys_databases\"", 0)); break; }
                     pieces.Add((Keywords.Contains(t.V) ? t.V : Ident(t.V), Keywords.Contains(t.V) && !t.Is("NULL") ? 3 : 0)); break;
                 case K.QId: pieces.Add((Quote(t.V), 0)); break;
                 case K.Name:
@@ -345,7 +347,7 @@ class Translator
     {
         var parts = t.Parts.Select(p => p.V).ToList();
         if (parts.Count == 4) parts.RemoveAt(0);
-        if (parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
+        if ((parts.Count >= 2 && parts[^1].Equals("databases", StringComparison.OrdinalIgnoreCase) && parts[^2].Equals("sys", StringComparison.OrdinalIgnoreCase)) || parts[^1].Equals("sysdatabases", StringComparison.OrdinalIgnoreCase)) { eng.Databases(); return "temp.\"sys_databases\""; }
         if (parts.Count >= 2 && parts[0].Equals("tempdb", StringComparison.OrdinalIgnoreCase) && parts[^1].ToLowerInvariant() is "sysobjects" or "objects" or "tables") return "\"tempdb_sysobjects\"";
         if (parts.Count == 3 && (parts[1].Equals("sys", StringComparison.OrdinalIgnoreCase) || parts[1].Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase))) parts.RemoveAt(0);
         if (parts.Count == 3 && parts[0] != "" && parts[1] == "" && parts[2].StartsWith("sp_")) parts.RemoveAt(0);
@@ -403,6 +405,7 @@ class Translator
             weak = lt.K == K.Str ? "nvarchar" : lt.K == K.Num ? (lt.V.Contains('.') ? "float" : "int") : null;
         switch (fn.ToLowerInvariant())
         {
+            case "string_split": return Quote(eng.Split(args.Select(a => Emit(a, false)).ToList(), cur));
             case "update": return $"tsql_updated('{TypeText(kids)}')";
             case "cast": case "try_cast":
                 {
@@ -410,6 +413,13 @@ class Translator
                     if (at < 0) break;
                     cast = TypeText(kids.Skip(at + 1).ToList());
                     return $"tsql_{(fn.Length > 4 ? "try_" : "")}convert('{cast}', {Emit(kids.Take(at).ToList(), false)})";
+                }
+            case "parse": case "try_parse":
+                {
+                    int at = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("AS")), us = kids.FindIndex(k => !k.Group && !k.Case && k.T.Is("USING"));
+                    if (at < 0) break;
+                    cast = TypeText(kids.Skip(at + 1).Take((us < 0 ? kids.Count : us) - at - 1).ToList());
+                    return $"tsql_parse('{cast}', {Emit(kids.Take(at).ToList(), false)}, {(us < 0 ? "NULL" : Emit(kids.Skip(us + 1).ToList(), false))}, {(fn.Length > 5 ? 1 : 0)})";
                 }
             case "convert": case "try_convert":
                 if (args.Count < 2) break;
