@@ -1,0 +1,10 @@
+' The grid and view that frmGRDBchildGrid and frmDscsrchGrid name under Inv.MyXtraGrid: a GridControl whose default view is a MyGridView.
+Namespace MyXtraGrid
+    Public Class MyGridControl
+        Inherits DevExpress.XtraGrid.GridControl
+    End Class
+
+    Public Class MyGridView
+        Inherits DevExpress.XtraGrid.Views.Grid.GridView
+    End Class
+End Namespace
