@@ -399,7 +399,7 @@ Partial Friend Class frmBatch
                 composite.CreateDocument(printingSystem1)
                 composite.Margins.Left = 0
                 composite.Margins.Right = 0
-                composite.PaperKind = Drawing.Printing.PaperKind.A4
+                composite.PaperKind = System.Drawing.Printing.PaperKind.A4
                 composite.Landscape = True
                 Try
 

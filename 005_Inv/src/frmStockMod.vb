@@ -92,7 +92,7 @@ Friend Class frmStockMod
 
             ' A negative SqlError counts as failure; returning here leaves the result False, so
             ' the caller rolls back.
-            If SqlError < 0 Then
+            If SQLLib.SqlError < 0 Then
                 Exit Function
             End If
 

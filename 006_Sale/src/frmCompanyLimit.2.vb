@@ -1,4 +1,4 @@
-Partial Friend Class frmCompanyLimit
+﻿Partial Friend Class frmCompanyLimit
     Inherits DevExpress.XtraEditors.XtraForm
 
     Public WithEvents Label2 As System.Windows.Forms.Label
@@ -169,7 +169,9 @@ err:
         ChildFrm.Dsc4.Text = Dsc4.Text
         ChildFrm.StrDate.Text = StrDate.Text
 
-        ChildFrm.ShowDialog()
+        If ChildFrm.ShowDialog() = DialogResult.OK Then
+            Dsc3.Text = ChildFrm.Dsc3.Text : Dsc4.Text = ChildFrm.Dsc4.Text : StrDate.Text = ChildFrm.StrDate.Text
+        End If
     End Sub
 
     Private Sub CompanyCode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CompanyCode.TextChanged

@@ -155,6 +155,11 @@ err_:
         End If
     End Function
 
+    ' Frame2 goes back right under Frame1; FrmHeight then lays out its fields and the buttons.
+    Private Sub DefaultPlace()
+        Frame2.Top = Frame1.Top + Frame1.Height
+    End Sub
+
     Public Sub FrmHeight()
         Dim i As Short
         Dim j As Short

@@ -41,7 +41,7 @@ Partial Friend Class frmDist
     ''' <summary>
     ''' In VB.NET both names in this Dim take the type typAccess; UserAcR is not left as Object.
     ''' </summary>
-    Dim UserAcR, UserAcRMali As TALRANEX.Pub1.typAccess
+    Dim UserAcR, UserAcRMali As JMPUB.Pub1.typAccess
 
     ''' <summary>
     ''' The thirteen constants from here to clStatus use each value from 0 to 12 exactly once, with

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports C1.Win.C1FlexGrid.Classic
-Imports TALRANEX
-Imports TALRANEX.Pub1
+Imports JMPUB
+Imports JMPUB.Pub1
 
 Friend Class frmFactAuto
     Inherits DevExpress.XtraEditors.XtraForm

@@ -201,7 +201,7 @@ Friend Class frmInvPer
 				MoveHandleKey(KeyCode)
 		End Select
 		
-		If KeyCode = vbKeyF2 Then
+		If KeyCode = Keys.F2 Then
 			Dsc_Srch.DscSrch(Pub1.enmSearchCode.Detail_Acc, DetailCode, DetailDesc, Pub1.CallTypeEnum.Search, "", Nothing, 0, 0, DevTools.DataLoadType.Common)
 		End If
 	End Sub

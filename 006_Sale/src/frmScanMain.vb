@@ -84,7 +84,7 @@ Friend Class frmScanMain
     ''' Returning True swallows the message. Only messages TWAIN does not recognise (Not) go on to
     ''' normal window handling.
     ''' </summary>
-    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+    Private Function PreFilterMessage(ByRef m As System.Windows.Forms.Message) As Boolean Implements IMessageFilter.PreFilterMessage
         Select Case tw.PassMessage(m)
             Case TwainCommand.TransferReady
                 ' Pictures are transferred before the source is closed. Each entry is an IntPtr

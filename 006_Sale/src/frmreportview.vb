@@ -26,7 +26,7 @@ Friend Class frmreportview
     ''' shows this form modelessly with repGenForm as owner. The show happens only when every step
     ''' succeeds.
     ''' </summary>
-    Public Sub outcall(ByVal ReportId As Long, ByVal queryStr As String, ByRef columnName() As String, Optional ByVal caption As String = "", Optional ByRef pReportTitle As String = "", Optional ByRef viewForm As System.Windows.Forms.Form = Nothing, Optional ByRef repGenForm As Sale.frmReportGenerator = Nothing, Optional ByRef ViewType As Short = 0)
+    Public Sub outcall(ByVal ReportId As Long, ByVal queryStr As String, ByRef columnName() As String, Optional ByVal caption As String = "", Optional ByRef pReportTitle As String = "", Optional ByRef viewForm As System.Windows.Forms.Form = Nothing, Optional ByRef repGenForm As frmReportGenerator = Nothing, Optional ByRef ViewType As Short = 0)
 
 
         Dim i As Int32

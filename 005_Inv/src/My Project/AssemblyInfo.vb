@@ -2,3 +2,4 @@
 Imports System.Reflection
 <Assembly: AssemblyTitle("Inv")>
 <Assembly: AssemblyProduct("Inv")>
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Sale")>
