@@ -372,7 +372,7 @@ EventExitSub:
         End If
         dcmInvCode.DataSource = dtb.DefaultView.ToTable
         '----
-        LcnLocationSel.DropDownFormClassName = SysAssemblyDetect(objConnect.SystemCode) & ".frmLocationTree"
+        LcnLocationSel.DropDownFormClassName = GetType(frmLocationTree).FullName
         Dim SFL As frmLocationTree = LcnLocationSel.DropDownForm
         SFL.SplitContainerControl1.PanelVisibility = DevExpress.XtraEditors.SplitPanelVisibility.Panel1
         ' Column 9 is edited through the location tree dropdown, not by typing a free value.

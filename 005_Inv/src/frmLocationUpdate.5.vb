@@ -277,7 +277,7 @@ CmdSave_SaveErr2:
     End Sub
     Private Sub LcnLocationSel_KeyDown(ByVal sender As Object, ByVal EventArgs As System.Windows.Forms.KeyEventArgs) Handles LcnLocationSel.KeyDown
         If EventArgs.KeyCode = Keys.F2 Or EventArgs.KeyCode = Keys.F3 Or EventArgs.KeyCode = Keys.F1 Then
-            LcnLocationSel.DropDownFormClassName = DevTools.SysAssemblyDetect(Pub1.objConnect.SystemCode) & ".frmLocationTree"
+            LcnLocationSel.DropDownFormClassName = GetType(frmLocationTree).FullName
             Dim DropDownFormGG As frmLocationTree = CType(LcnLocationSel.DropDownForm, frmLocationTree)
             DropDownFormGG.SplitContainerControl1.PanelVisibility = SplitPanelVisibility.Panel1
 
