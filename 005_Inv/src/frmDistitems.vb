@@ -10,7 +10,7 @@ Friend Class frmDistitems
 	Private Sub frmTotDocItem_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		SumDebtor.Text = 0
 		SumCreditor.Text = 0
-		Dim frmDistOBJ As New frmDist
+		Dim frmDistOBJ As Object = Application.OpenForms("frmDist") ' the open distribution form (Inv or Sale)
         TotDocNo.Text = frmDistOBJ.idDis.Text
         StartDate.Text = frmDistOBJ.StartDate.Text
         EndDate.Text = frmDistOBJ.End_Date.Text
@@ -23,14 +23,15 @@ Friend Class frmDistitems
             Dim Rs As DataTableReader
 			SumDebtor.Text = 0
 			SumCreditor.Text = 0
-			Dim frmDistOBJ As New frmDist
+			Dim frmDistOBJ As Object = Application.OpenForms("frmDist") ' the open distribution form (Inv or Sale)
             Sql = " A_BalTot2 '" & Replace(frmDistOBJ.FinancYear.Text, "'", "''") & "' , " & Str(frmDistOBJ.StartDateVal) & " , " & Str(frmDistOBJ.EndDateVal)
-            Rs = New DataTableReader(SelectX(Sql))
+            Dim T As DataTable = SelectX(Sql)
+            Rs = New DataTableReader(T)
             While Rs.Read()
                 SumDebtor.Text = SumDebtor.Text + Rs.Item("DebtPrice")
                 SumCreditor.Text = SumCreditor.Text + Rs.Item("CredPrice")
             End While
-            DataGrid1.DataSource = Rs
+            DataGrid1.DataSource = T
             ' Format only after the loop, so the running totals stay plain numbers while adding.
             SumDebtor.Text = LPriceFormat(SumDebtor.Text)
             SumCreditor.Text = LPriceFormat(SumCreditor.Text)

@@ -145,7 +145,7 @@ Partial Friend Class frmLocationUpdate
 
         Dim frm As frmLocationTree = LcnLocationSel.DropDownForm
         frm.SplitContainerControl1.PanelVisibility = SplitPanelVisibility.Panel1
-        frm.outcall(DevTools.LcnType.LcnZone, sigle:=True)
+        frm.outcall(DevTools.LcnType.LcnZone, 0, True)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Err_ = 1
         cmdAction(1).Enabled = False

@@ -56,8 +56,8 @@ Partial Class frmLocationUpdate
 
         FrmLocTree.Options = CType(17, C1.Win.C1Input.DropDownFormOptionsFlags)
 
-        FrmLocTree.Height = frmMain.Height
-        FrmLocTree.Width = frmMain.Width
+        FrmLocTree.Height = Application.OpenForms("frmMain").Height
+        FrmLocTree.Width = Application.OpenForms("frmMain").Width
 
         ' Opens the tree at zone level.
         FrmLocTree.outcall(DevTools.LcnType.LcnZone, 0, True, Me, -1, "%", 0, -1, -1)

@@ -173,7 +173,7 @@ Partial Friend Class frmDist
             Exit Sub
         End If
         Me.Cursor = Cursors.WaitCursor
-        Dim f As New frmDistitems
+        Dim f As New Inv.frmDistitems
         f.Show()
         Me.Cursor = Cursors.Default
     End Sub
