@@ -34,3 +34,13 @@ CREATE TABLE Distribute (
     PRIMARY KEY (id, FinancYear, InvCode)
 )
 GO
+-- Supply sources of goods edited in frmFormula (its grid takes the columns by name; ID is typed by the user).
+CREATE TABLE I_GoodSource (
+    ID int NOT NULL PRIMARY KEY,
+    description nvarchar(200) NULL,
+    PreparWeek float NULL,
+    AddPreparWeek float NULL,
+    cof float NULL,
+    PrepareDif float NULL
+)
+GO
