@@ -256,7 +256,7 @@ Partial Friend Class frmBatch
     End Sub
 
     Private Sub InvPlace_Enter(sender As Object, e As EventArgs) Handles InvPlace.Enter
-        Description.SelectAll()
+        InvPlace.SelectAll()
     End Sub
 
     Private Sub InvPlace_KeyDown(sender As Object, EventArgs As KeyEventArgs) Handles InvPlace.KeyDown

@@ -26,7 +26,7 @@ Partial Friend Class frmGRDBchildGrid
         With pub1.objYear
             If .DateCorrect(CStr(StrDate.Text), False) < 0 Then
                 StrDate.Focus()
-                Tlbchap.Enabled = True
+                TlbSaveAs.Enabled = True
                 cmdFilter.Enabled = True
                 Exit Sub
             End If

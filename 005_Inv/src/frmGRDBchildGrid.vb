@@ -79,8 +79,8 @@ Partial Friend Class frmGRDBchildGrid
     Private Repositorylookupindex As Integer
 
 
-    Private JASteps As DataTable
-    Private JRSteps As DataTable
+    Private JASteps As New DataTable
+    Private JRSteps As New DataTable
 
 
     ''' <summary>

@@ -46,7 +46,7 @@ Partial Friend Class frmLocationUpdate
         LoadData(txtFinance.Text, "-1", txtInvCode.Text, "-1", Trim(txtGoodCode.Text), mseFDate.Text, mseTDate.Text)
     End Sub
 
-    Private Sub chkStock_CheckStateChanged(eventSender As System.Object, eventArgs As System.EventArgs)
+    Private Sub chkStock_CheckStateChanged(eventSender As System.Object, eventArgs As System.EventArgs) Handles chkStock.CheckStateChanged
         Dim i As Short
         Dim k As Boolean = False
         With flxLocationList

@@ -120,7 +120,7 @@ Friend Class frmAccTreeview
     Private Sub frmAccTree_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Click
         Dim strResult As String = ""
         Dim intX As Short
-        For intX = 1 To TreeView1.Nodes.Count
+        For intX = 0 To TreeView1.Nodes.Count - 1
             strResult = strResult & TreeView1.Nodes.Item(intX).Index & " Key: " & TreeView1.Nodes.Item(intX).Name & " Text: " & TreeView1.Nodes.Item(intX).Text & vbLf
         Next
         MsgBox(strResult)

@@ -91,7 +91,7 @@ err:
 
     End Sub
 
-    Private Sub Address_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Address_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Address.TextChanged
         cmdSave.Enabled = True
     End Sub
 

@@ -179,7 +179,7 @@ Err_Renamed:
     Private Sub Dsc4_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Dsc4.TextChanged
         cmdSave.Enabled = True
     End Sub
-    Private Sub EconomicCode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub EconomicCode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EconomicCode.TextChanged
         cmdSave.Enabled = True
     End Sub
     Private Sub Fax_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Fax.TextChanged
@@ -203,16 +203,16 @@ Err_Renamed:
         ' nothing changes KeyAscii.
         If KeyAscii = 0 Then eventArgs.Handled = True
     End Sub
-    Private Sub EconomicCode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub EconomicCode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles EconomicCode.Enter
         EconomicCode.SelectAll()
 
     End Sub
-    Private Sub EconomicCode_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+    Private Sub EconomicCode_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles EconomicCode.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         MoveHandle(KeyCode)
     End Sub
-    Private Sub EconomicCode_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub EconomicCode_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles EconomicCode.KeyPress
         Dim KeyAscii As Short = AscW(eventArgs.KeyChar)
         cmdSave.Enabled = True
         eventArgs.KeyChar = ChrW(KeyAscii)

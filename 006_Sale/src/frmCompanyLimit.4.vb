@@ -8,11 +8,11 @@ Partial Class frmCompanyLimit
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         JMPUB.Tools.MoveHandle(KeyCode)
     End Sub
-    Private Sub Address_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Address_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Address.Enter
         ' Typing then replaces the whole address.
         Address.SelectAll()
     End Sub
-    Private Sub Address_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Address_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Address.KeyPress
         Dim KeyAscii As Short = AscW(eventArgs.KeyChar)
         ' Any keypress enables saving, Backspace included.
         cmdSave.Enabled = True
@@ -22,7 +22,7 @@ Partial Class frmCompanyLimit
             eventArgs.Handled = True
         End If
     End Sub
-    Private Sub Address_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
+    Private Sub Address_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Address.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
         JMPUB.Tools.MoveHandle(KeyCode)

@@ -69,6 +69,7 @@ Partial Friend Class frmCompanyLimit
 
             strSQL_Update = strSQL_Update & " WHERE DetailAccCode = " & CompanyCode.Text
 
+            errn = SQLLib.ExecuteX(strSQL_Update, False, 200, False, True, 0, Tran)
             If errn < 0 Then GoTo EventErrHandler
 
         Else
@@ -112,6 +113,7 @@ Partial Friend Class frmCompanyLimit
                 strSQL_Insert = strSQL_Insert & " NULL )"
             End If
 
+            errn = SQLLib.ExecuteX(strSQL_Insert, False, 200, False, True, 0, Tran)
             If errn < 0 Then GoTo EventErrHandler
 
         End If
@@ -188,6 +190,7 @@ Partial Friend Class frmCompanyLimit
 
             strSQL_Insert = strNameFld & strValue
 
+            errn = SQLLib.ExecuteX(strSQL_Insert, False, 200, False, True, 0, Tran)
             If errn < 0 Then GoTo EventErrHandler
 
         Else                'Record Is Found In CompanyPersonIdent

@@ -76,7 +76,7 @@ Partial Friend Class frmCompanyLimit
 
 
             ' n holds only the row count from the second delete.
-            If n = 0 Then
+            If n > 0 Then
                 Call clearForm()
                 CompanyCode.Text = ""
             End If

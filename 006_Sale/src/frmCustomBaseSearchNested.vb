@@ -938,7 +938,7 @@ GetDetailsLabel:
                             OutGrid.set_TextMatrix(K, clFactBaseYear, fgList.get_TextMatrix(i, clBaseYear))
                             OutGrid.set_TextMatrix(K, clFactBaseNo, fgList.get_TextMatrix(i, clBaseNo))
                             OutGrid.set_TextMatrix(K, clFactBaseItemRow, fgList.get_TextMatrix(i, clItemRow))
-                            OutGrid.set_TextMatrix(K, clFactGoodCode, fgList.get_TextMatrix(i, clGoodName))
+                            OutGrid.set_TextMatrix(K, clFactGoodCode, fgList.get_TextMatrix(i, clGoodCode))
                             OutGrid.set_TextMatrix(K, clFactGoodName, fgList.get_TextMatrix(i, clGoodName))
                             OutGrid.set_TextMatrix(K, clFactSecondAmount, fgList.get_TextMatrix(i, clSecondAmount))
                             OutGrid.set_TextMatrix(K, clFactSecondUnit, fgList.get_TextMatrix(i, clSecondUnit))
@@ -950,7 +950,7 @@ GetDetailsLabel:
                             ' either cell is empty or not numeric.
                             OutGrid.set_TextMatrix(K, clFactPrice, CStr(CDbl(fgList.get_TextMatrix(i, clFee)) * CDbl(fgList.get_TextMatrix(i, clAmount))))
                             OutGrid.set_TextMatrix(K, clFactRedPercent, CStr(0))
-                            OutGrid.set_TextMatrix(K, clFacttotPrice, fgList.get_TextMatrix(K, clGoodName))
+                            OutGrid.set_TextMatrix(K, clFacttotPrice, OutGrid.get_TextMatrix(K, clFactPrice))
                             OutGrid.set_TextMatrix(K, clFactRowDesc, fgList.get_TextMatrix(i, clRowDesc))
                             OutGrid.set_TextMatrix(K, clFactRD_UID, fgList.get_TextMatrix(i, clBaseItemID))
                             K = K + 1

@@ -58,6 +58,7 @@ Friend Class frmFactAuto
     Private Sub cmbInvCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbInvCode.KeyPress
         Dim KeyAscii As Integer = AscW(e.KeyChar)
         Tools.PrgKeyPress(KeyAscii, mduRS.KeyMode.numeric_)
+        e.KeyChar = ChrW(KeyAscii) : e.Handled = (KeyAscii = 0)
     End Sub
 
 
@@ -478,7 +479,7 @@ L1:
             End If
             If pDetailCode2 > -1 Then
                 .DetailCode2.Text = CStr(pDetailCode2)
-                If pLockPassedDetails And pDetailCode1 <> 0 Then .DetailCode1.ReadOnly = True
+                If pLockPassedDetails And pDetailCode2 <> 0 Then .DetailCode2.ReadOnly = True
             End If
             If Not pGoodCodeLock Then
                 .Command1(1).Visible = True

@@ -46,10 +46,10 @@ Friend Class frmModSubGroup
         MyTransaction.Commit()
         myErr = False
         If Pub1.strWhichOpenForm = "FrmAccDefinition" Then
-            Dim ObjAccDef As New frmAccDefinition
+            Dim ObjAccDef As frmAccDefinition = Application.OpenForms("frmAccDefinition")
             ObjAccDef.Refresh_SubGroup(ObjAccDef.GrpTypeIndex)
         Else
-            Dim ObjAccTree As New frmAccTree
+            Dim ObjAccTree As frmAccTree = Application.OpenForms("frmAccTree")
             ObjAccTree.RefTree(ObjAccTree.Accnod.Node)
         End If
 

@@ -302,7 +302,7 @@ Friend Class frmScanMain
         ' Assigning the same image again forces a redraw. An image must already be shown.
         Dim originalImage As Image = RecImage.Image
 
-        RecImage.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
+        RecImage.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
         RecImage.Image = originalImage
 
     End Sub
@@ -365,10 +365,10 @@ Friend Class frmScanMain
     End Function
 
     Private Sub CmdrotateLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdrotateLeft.Click
-        ' Rotate90FlipNone turns the image clockwise. As with the other button, the image is
+        ' Rotate270FlipNone turns the image counter-clockwise. As with the other button, the image is
         ' reassigned only to trigger a repaint.
         Dim originalImage As Image = RecImage.Image
-        RecImage.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
+        RecImage.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         RecImage.Image = originalImage
     End Sub
 End Class

@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 Partial Public Class frmVisPorsant
     Inherits C1.Win.C1Ribbon.C1RibbonForm
 
-    Private Sub frmTamin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmTamin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' UserAcR governs saving (IsWrite in cmdSave), and UserDocAcR governs the document group.
         UserAcR = JMPUB.UserAccess.AccessRight(CShort(JMPUB.Pub1.MyUserCode), JMPUB.Pub1.objConnect.SystemCode, 123)
