@@ -65,3 +65,66 @@ BEGIN
     END
 END
 GO
+-- Chart of accounts edited by frmAccDefinition/frmAccTree and the frmMod* dialogs: group (GrpType 1..3) > subgroup > total > assistant.
+-- 13_Reports.sql makes shorter versions of the last three only when none exist.
+CREATE TABLE A_AccGroup (
+    GrpCode int NOT NULL PRIMARY KEY,
+    GrpDesc nvarchar(200) NOT NULL,
+    GrpType smallint NOT NULL,
+    TarazId smallint NULL,
+    SumDesc nvarchar(200) NULL,
+    SumFlag bit NULL
+)
+GO
+CREATE TABLE A_AccSubGroup (
+    SubGrpCode int NOT NULL PRIMARY KEY,
+    SubGrpDesc nvarchar(200) NOT NULL,
+    GrpCode int NULL
+)
+GO
+-- AccNature: 0, 1 or 2 as the three nature buttons of frmModTotalAcc.
+CREATE TABLE A_TotalAccIdent (
+    TotalAccCode int NOT NULL PRIMARY KEY,
+    TotalAccDesc nvarchar(200) NOT NULL,
+    SubGrpCode int NULL,
+    AccNature smallint NULL
+)
+GO
+-- AccCondition 0..3: 0 = a detail account is required at that level (stored inverted by frmModAstAcc).
+CREATE TABLE A_AstAccIdent (
+    AstAccCode int NOT NULL PRIMARY KEY,
+    AstAccDesc nvarchar(200) NOT NULL,
+    TotalAccCode int NULL,
+    GovCoBudgetMap int NULL,
+    AccCondition smallint NULL,
+    AutoDocFlag bit NULL,
+    AccCondition2 smallint NULL,
+    AccCondition3 smallint NULL
+)
+GO
+-- Grids take these columns by name (fgAccTotal, fgAccDetails).
+CREATE VIEW A_vwTotalAccIdent
+AS
+SELECT TotalAccCode, TotalAccDesc, AccNature, SubGrpCode FROM A_TotalAccIdent
+GO
+CREATE VIEW A_vwAstAccIdent
+AS
+SELECT AstAccCode, AstAccDesc, AccCondition, AccCondition2, AccCondition3, AutoDocFlag, TotalAccCode, GovCoBudgetMap FROM A_AstAccIdent
+GO
+-- The four levels that 005 frmAccSrch walks down: each row's Code is the Parent of the next level.
+CREATE VIEW Z_AccSrch_v1
+AS
+SELECT GrpCode AS Code, GrpDesc AS Dsc, GrpType AS Parent FROM A_AccGroup
+GO
+CREATE VIEW Z_AccSrch_v2
+AS
+SELECT SubGrpCode AS Code, SubGrpDesc AS Dsc, GrpCode AS Parent FROM A_AccSubGroup
+GO
+CREATE VIEW Z_AccSrch_v3
+AS
+SELECT TotalAccCode AS Code, TotalAccDesc AS Dsc, SubGrpCode AS Parent FROM A_TotalAccIdent
+GO
+CREATE VIEW Z_AccSrch_v4
+AS
+SELECT AstAccCode AS Code, AstAccDesc AS Dsc, TotalAccCode AS Parent FROM A_AstAccIdent
+GO
