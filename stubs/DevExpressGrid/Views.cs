@@ -170,7 +170,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         // ---- data
         internal IList List { get { EnsureRows(); return list; } }
-        internal void DataChanged(bool rebind) { if (rebind) Unwatch(); dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
+        internal void DataChanged(bool rebind) { if (rebind) { Unwatch(); focused = InvalidRowHandle; } dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
         void Unwatch() { if (watched != null) watched.ListChanged -= OnListChanged; watched = null; list = null; }
         void OnListChanged(object s, ListChangedEventArgs e)
         {
@@ -197,6 +197,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             if (!dirty || syncing) return;
             syncing = true;
+            int before = focused; var beforeItem = list != null && before >= 0 && before < rows.Count && rows[before] < list.Count ? list[rows[before]] : null;
             try
             {
                 dirty = false;
@@ -204,9 +205,11 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (list != null && props == null) props = ListBindingHelper.GetListItemProperties(list);
                 if (list != null && Columns.Count == 0 && OptionsBehavior.AutoPopulateColumns) PopulateColumns();
                 BuildRows();
+                if (beforeItem != null && list != null) { int h = rows.IndexOf(list.IndexOf(beforeItem)); if (h >= 0) focused = h; }
             }
             finally { syncing = false; }
             SyncGrid();
+            if (focused != before) FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(before, focused));
         }
         void BuildRows()
         {
@@ -544,10 +547,10 @@ namespace DevExpress.XtraGrid.Views.Base
         BaseEdit editor; int edRow; GridColumn edCol;
         bool ShowInplace(int r, int k)
         {
-            var t = Shown; var c = shownCols[k];
-            if (c.ColumnEdit == null || c.ColumnEdit is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
+            var t = Shown; var c = shownCols[k]; var item = EditorFor(r, c);
+            if (item == null || item is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
             CloseInplace(true);
-            var ed = c.ColumnEdit.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
+            var ed = item.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
             ed.EditValue = v is DBNull ? null : v; var rc = t.GetCellDisplayRectangle(k, r, false); rc.Offset(t.Location); ed.Bounds = rc; ed.RightToLeft = t.RightToLeft;
             editor = ed; edRow = r; edCol = c;
             ed.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter || e.KeyCode == Keys.Tab) { CloseInplace(true); e.Handled = true; } else if (e.KeyCode == Keys.Escape) { CloseInplace(false); e.Handled = true; } };
@@ -651,16 +654,21 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 if (t.IsCurrentCellInEditMode) t.CancelEdit();
                 var vis = VisibleColumnsInOrder();
-                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name));
+                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name + ":" + IsCheck(c)));
                 if (sig != columnsSig)
                 {
                     columnsSig = sig; shownCols = vis;
                     t.Rows.Clear(); t.Columns.Clear();
                     foreach (var c in vis)
                     {
-                        DataGridViewColumn dc = ColumnType(c) == typeof(bool) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
-                        dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c); dc.SortMode = DataGridViewColumnSortMode.Programmatic;
+                        DataGridViewColumn dc = IsCheck(c) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
+                        dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                         if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
+                        var ap = c.AppearanceCell;
+                        if (!ap.BackColor.IsEmpty) dc.DefaultCellStyle.BackColor = ap.BackColor;
+                        if (!ap.ForeColor.IsEmpty) dc.DefaultCellStyle.ForeColor = ap.ForeColor;
+                        if (ap.Options.UseFont) dc.DefaultCellStyle.Font = ap.Font;
+                        if (ap.TextOptions.HAlignment != HorzAlignment.Default) dc.DefaultCellStyle.Alignment = ap.TextOptions.HAlignment == HorzAlignment.Center ? DataGridViewContentAlignment.MiddleCenter : ap.TextOptions.HAlignment == HorzAlignment.Far ? DataGridViewContentAlignment.MiddleRight : DataGridViewContentAlignment.MiddleLeft;
                         dc.HeaderCell.SortGlyphDirection = c.SortOrder == ColumnSortOrder.Ascending ? SortOrder.Ascending : c.SortOrder == ColumnSortOrder.Descending ? SortOrder.Descending : SortOrder.None;
                         t.Columns.Add(dc);
                     }
@@ -677,9 +685,10 @@ namespace DevExpress.XtraGrid.Views.Base
                 t.RowHeadersVisible = !(this is Views.Grid.GridView gv) || gv.OptionsView.ShowIndicator;
                 t.ColumnHeadersVisible = !(this is Views.Grid.GridView gv2) || gv2.OptionsView.ShowColumnHeaders;
                 t.MultiSelect = OptionsSelection.MultiSelect;
+                GridControl.Table.EnterMovesNext = this is Views.Grid.GridView nv && nv.OptionsNavigation.EnterMoveNextColumn;
                 var full = !OptionsBehavior.Editable || OptionsSelection.MultiSelect && OptionsSelection.MultiSelectMode != Views.Grid.GridMultiSelectMode.CellSelect;
                 t.SelectionMode = full ? DataGridViewSelectionMode.FullRowSelect : DataGridViewSelectionMode.RowHeaderSelect;
-                GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || findText.Length > 0;
+                GridControl.FindBox.Visible = OptionsFind.AlwaysVisible || OptionsView.ShowAutoFilterRow || findText.Length > 0 || GridControl.FindBox.Focused;
             }
             finally { showing = false; }
             SyncFooter();
@@ -691,7 +700,7 @@ namespace DevExpress.XtraGrid.Views.Base
             for (int k = 0; k < shownCols.Count && k < r.Cells.Count; k++)
             {
                 var c = shownCols[k]; var v = ListValue(li, c);
-                r.Cells[k].Value = r.Cells[k] is DataGridViewCheckBoxCell ? (v is bool b ? b : (object)false) : DisplayText(li, c, v);
+                r.Cells[k].Value = r.Cells[k] is DataGridViewCheckBoxCell ? Checked(c, v) : (object)DisplayText(li, c, v);
                 r.Cells[k].ErrorText = h == focused ? GetColumnError(c) : "";
             }
             StyleRow(r, h);
@@ -786,6 +795,19 @@ namespace DevExpress.XtraGrid.Views.Base
             try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); SyncRow(r); }
             HiddenEditor?.Invoke(this, EventArgs.Empty);
         }
+        // check cells toggle on a click, through the same events as an edit
+        internal void UiToggle(int r, int k)
+        {
+            if (r < 0 || r >= rows.Count || k >= shownCols.Count || CellReadOnly(shownCols[k])) return;
+            var e = new CancelEventArgs(); ShowingEditor?.Invoke(this, e); if (e.Cancel) return;
+            var c = shownCols[k]; var old = GetRowCellValue(r, c);
+            object v = c.ColumnEdit is RepositoryItemCheckEdit ce ? (Checked(c, old) ? ce.ValueUnchecked : ce.ValueChecked) : !(old is true);
+            CellValueChanging?.Invoke(this, new CellValueChangedEventArgs(r, c, v));
+            try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); }
+        }
+        internal virtual RepositoryItem EditorFor(int r, GridColumn c) => c.ColumnEdit;
+        bool IsCheck(GridColumn c) => c.ColumnEdit is RepositoryItemCheckEdit || c.ColumnEdit == null && ColumnType(c) == typeof(bool);
+        static bool Checked(GridColumn c, object v) => c.ColumnEdit is RepositoryItemCheckEdit ce ? ce.GetDisplayText(v) == "Checked" : v is true;
         internal void UiShownEditor() => ShownEditor?.Invoke(this, EventArgs.Empty);
         internal void UiHeaderClick(int k, MouseEventArgs m)
         {
