@@ -445,10 +445,12 @@ namespace C1.Win.C1FlexGrid
             Arrange();
             var g = e.Graphics;
             g.Clear(Styles.EmptyArea.BackColor.IsEmpty ? SystemColors.AppWorkspace : Styles.EmptyArea.BackColor);
-            foreach (var lr in lRows)
+            for (int i = 0; i < lRows.Count; i++)
                 foreach (var lc in lCols)
                 {
+                    var lr = lRows[i];
                     int r = lr[0], c = lc[0]; var rc = Mirror(lc[1], lr[1], lc[2], lr[2]);
+                    bool mergeUp = i > 0 && Merges(lRows[i - 1][0], r, c), mergeDown = i + 1 < lRows.Count && Merges(r, lRows[i + 1][0], c);
                     if (!e.ClipRectangle.IntersectsWith(rc)) continue;
                     var st = ResolveStyle(r, c);
                     if (IsCellSelected(r, c)) { st.BackColor = Styles.Highlight.BackColor; st.ForeColor = Styles.Highlight.ForeColor; }
@@ -460,7 +462,8 @@ namespace C1.Win.C1FlexGrid
                         if (oe.Handled) continue;
                         st = oe.Style ?? st; text = oe.Text;
                     }
-                    PaintCell(g, r, c, rc, st, text, DrawCellFlags.All);
+                    PaintCell(g, r, c, rc, st, mergeUp ? "" : text, mergeDown ? DrawCellFlags.Background | DrawCellFlags.Content : DrawCellFlags.All);
+                    if (mergeDown) using (var p = new Pen(GridColor)) g.DrawLine(p, Rtl ? rc.Left : rc.Right - 1, rc.Top, Rtl ? rc.Left : rc.Right - 1, rc.Bottom - 1);
                 }
             if (ShowErrors && (GetRowErrorInfo != null || GetCellErrorInfo != null))
                 foreach (var lr in lRows)
@@ -478,6 +481,16 @@ namespace C1.Win.C1FlexGrid
                 var rc = GetCellRect(row, col); if (!rc.IsEmpty) ControlPaint.DrawFocusRectangle(g, new Rectangle(rc.X + 1, rc.Y + 1, rc.Width - 3, rc.Height - 3));
             }
         }
+        // vertical merging of equal neighbours in columns that allow it; "restrict" modes also need the column before to merge
+        bool Merges(int r1, int r2, int c)
+        {
+            if (AllowMerging == AllowMergingEnum.None || AllowMerging == AllowMergingEnum.FixedOnly || AllowMerging == AllowMergingEnum.Nodes || r1 < rows.Fixed || c < 0) return false;
+            if (!cols[c].AllowMerging || rows[r1].isNode || rows[r2].isNode) return false;
+            var t = GetDataDisplay(r1, c); if (t == "" || t != GetDataDisplay(r2, c)) return false;
+            if (AllowMerging == AllowMergingEnum.Free || AllowMerging == AllowMergingEnum.Spill || c <= cols.Fixed || !cols[c - 1].AllowMerging) return true;
+            return Merges(r1, r2, c - 1);
+        }
+        Rectangle Glyph(Rectangle rc, Row R) { int ind = Math.Max(0, R.level) * Tree.Indent + 3; return new Rectangle(Rtl ? rc.Right - ind - 9 : rc.Left + ind, rc.Top + (rc.Height - 9) / 2, 8, 8); }
         internal void PaintCell(Graphics g, int r, int c, Rectangle rc, CellStyle st, string text, DrawCellFlags flags)
         {
             bool fix = r < rows.Fixed || c < cols.Fixed;
@@ -486,7 +499,14 @@ namespace C1.Win.C1FlexGrid
             if ((flags & DrawCellFlags.Content) == 0) return;
             var inner = Rectangle.Inflate(rc, -2, 0);
             var R = rows[r];
-            if (R.isNode && c == Tree.Column && !fix) { int ind = Math.Max(0, R.level) * Tree.Indent; if (Rtl) inner.Width -= ind; else inner.X += ind; inner.Width = Math.Max(0, inner.Width - (Rtl ? 0 : ind)); }
+            if (R.isNode && c == Tree.Column && !fix)
+            {
+                var gl = Glyph(rc, R);
+                g.DrawRectangle(Pens.Gray, gl); g.DrawLine(Pens.Black, gl.Left + 2, gl.Top + 4, gl.Right - 2, gl.Top + 4);
+                if (R.collapsed) g.DrawLine(Pens.Black, gl.Left + 4, gl.Top + 2, gl.Left + 4, gl.Bottom - 2);
+                int used = Math.Max(0, R.level) * Tree.Indent + 12;
+                inner.Width = Math.Max(0, inner.Width - used); if (!Rtl) inner.X += used;
+            }
             var ck = GetCellCheck(r, c);
             if (ck != CheckEnum.None)
             {
@@ -552,7 +572,7 @@ namespace C1.Win.C1FlexGrid
             }
             if (h.Column < cols.Fixed) { if (cols.Count > cols.Fixed) Select(h.Row, cols.Fixed, h.Row, cols.Count - 1, false); return; }
             var R = rows[h.Row];
-            if (R.isNode && h.Column == Tree.Column) { var ce = new RowColEventArgs(h.Row, h.Column); BeforeCollapse?.Invoke(this, ce); if (!ce.Cancel) { R.Node.Collapsed = !R.collapsed; AfterCollapse?.Invoke(this, ce); } }
+            if (R.isNode && h.Column == Tree.Column && Rectangle.Inflate(Glyph(GetCellRect(h.Row, h.Column), R), 3, 3).Contains(e.Location)) { var ce = new RowColEventArgs(h.Row, h.Column); BeforeCollapse?.Invoke(this, ce); if (!ce.Cancel) { R.Node.Collapsed = !R.collapsed; AfterCollapse?.Invoke(this, ce); } }
             if ((ModifierKeys & Keys.Shift) != 0 && row >= 0) Select(row, col, h.Row, h.Column, true);
             else if (SelectionMode == SelectionModeEnum.ListBox && (ModifierKeys & Keys.Control) != 0) { R.Selected = !R.Selected; Select(h.Row, h.Column); Invalidate(); }
             else
@@ -986,6 +1006,7 @@ namespace C1.Win.C1FlexGrid
             Changed(); AfterFilter?.Invoke(this, EventArgs.Empty);
         }
         public void ClearFilter() { foreach (var c in cols) (c.Filter as ColumnFilter)?.Reset(); ApplyFilters(); }
+        public void ClearFilter(int col) { (cols[col].Filter as ColumnFilter)?.Reset(); ApplyFilters(); }
 
         // ---- sizing
         public void AutoSizeCols() => AutoSizeCols(0, cols.Count - 1, 4);
@@ -996,7 +1017,7 @@ namespace C1.Win.C1FlexGrid
                 for (int c = Math.Max(0, c1); c <= c2 && c < cols.Count; c++)
                 {
                     int w = 20;
-                    for (int r = Math.Max(0, r1); r <= r2 && r < rows.Count && r < 500; r++) w = Math.Max(w, TextRenderer.MeasureText(g, GetDataDisplay(r, c), Font).Width + extra + 4);
+                    for (int r = Math.Max(0, r1); r <= r2 && r < rows.Count && r < 200; r++) w = Math.Max(w, TextRenderer.MeasureText(g, GetDataDisplay(r, c), Font).Width + extra + 4);
                     cols[c].width = w;
                 }
             Changed();
