@@ -571,7 +571,7 @@ HandleErr:
     dv.DataSource = JMPUB.SQLLib.SelectX(strSQL, Nothing, "", True, 0, 200, False, False, 3600)
     If dv.Count < 1 Then GoTo No_Rec
     Select Case Type_
-      Case 0 'Accgroup
+      Case JMPUB.Pub1.EnmAccLevel.EnuAccGroup 'Accgroup
         If dv.Count <= 4 Then
           cmdUp.Item(0).Enabled = False
           cmdDown.Item(0).Enabled = False
@@ -621,7 +621,7 @@ HandleErr:
         'AddSubGroup
         _cmdAdd_1.Enabled = True
         Exit Sub
-      Case 1 'AccSubGroup
+      Case JMPUB.Pub1.EnmAccLevel.EnuAccSubGroup 'AccSubGroup
         If dv.Count <= 4 Then
           _cmdUp_1.Enabled = False
           _cmdDown_1.Enabled = False
