@@ -76,7 +76,7 @@ Partial Friend Class frmCompanyLimit
 
 
             ' n holds only the row count from the second delete.
-            If n = 0 Then
+            If n > 0 Then
                 Call clearForm()
                 CompanyCode.Text = ""
             End If
@@ -154,6 +154,11 @@ err_:
             isDetailCodeValid = True
         End If
     End Function
+
+    ' Frame2 goes back right under Frame1; FrmHeight then lays out its fields and the buttons.
+    Private Sub DefaultPlace()
+        Frame2.Top = Frame1.Top + Frame1.Height
+    End Sub
 
     Public Sub FrmHeight()
         Dim i As Short
