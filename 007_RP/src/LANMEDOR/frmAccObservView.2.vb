@@ -4,7 +4,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraPrintingLinks
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmAccObservView
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -47,7 +47,7 @@ Partial Friend Class frmAccObservView
     Private Sub ToAsstant_DropDownOpened(sender As Object, e As EventArgs) Handles ToAsstant.DropDownOpened
         ' The tree view class is set before the drop-down form is read, so the form that opens is
         ' an account tree. _Type limits it to subsidiary accounts.
-        ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frmX As frmAccTreeview = ToAsstant.DropDownForm
         frmX._Type = Pub1.EnmAccLevel.Astant
     End Sub
@@ -82,7 +82,7 @@ Partial Friend Class frmAccObservView
     End Sub
 
     Private Sub FromTotal_DropDownOpened(sender As Object, e As EventArgs) Handles FromTotal.DropDownOpened
-        FromTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frmX As frmAccTreeview = FromTotal.DropDownForm
         ' Both total-level boxes share the tree form class but fix _Type to the total level.
         frmX._Type = Pub1.EnmAccLevel.Total
@@ -120,7 +120,7 @@ Partial Friend Class frmAccObservView
 
 
     Private Sub ToTotal_DropDownOpened(sender As Object, e As EventArgs) Handles ToTotal.DropDownOpened
-        ToTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frmX As frmAccTreeview = ToTotal.DropDownForm
         frmX._Type = Pub1.EnmAccLevel.Total
     End Sub

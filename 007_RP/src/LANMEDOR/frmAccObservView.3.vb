@@ -1,4 +1,4 @@
-Namespace LANMEDOR
+Namespace RP
 Partial Class frmAccObservView
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -1,6 +1,6 @@
 Imports JMPub
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmAccObservView
 	Inherits DevExpress.XtraEditors.XtraForm
 	Friend WithEvents ChkSodZian As System.Windows.Forms.CheckBox

@@ -8,7 +8,7 @@ Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraPrintingLinks
 Imports DevExpress.XtraPivotGrid.Localization
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmAccObservViewNew
     Inherits DevExpress.XtraEditors.XtraForm
 
@@ -57,9 +57,6 @@ Partial Friend Class frmAccObservViewNew
     Private _pdtype As Short
     Private DocType As Short 'جهت تعیین اسناد موقت یا قطعی
 
-    Dim Remaind As Dictionary(Of Integer, Decimal)
-    Dim RemaindDebt As Dictionary(Of Integer, Decimal)
-    Dim RemaindCred As Dictionary(Of Integer, Decimal)
     Private Sub ArticleDesc_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArticleDesc.Enter
         ArticleDesc.SelectAll()
     End Sub
@@ -354,9 +351,6 @@ Partial Friend Class frmAccObservViewNew
         End If
     End Sub
 
-    Private customSum As Decimal
-    Private customSumDebt As Decimal
-    Private customSumCred As Decimal
 
     Private Sub AllTotalPageView_CustomSummaryCalculate(ByVal sender As Object, ByVal e As CustomSummaryEventArgs) Handles AllTotalPageView.CustomSummaryCalculate
         ' Start resets the running sums, which then accumulate row by row in the order the view

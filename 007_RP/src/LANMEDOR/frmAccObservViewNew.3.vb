@@ -15,7 +15,7 @@ Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.Utils.Menu
 Imports System.Data.SQLite
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmAccObservViewNew
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -9,7 +9,7 @@ Imports DevExpress.XtraGrid.Columns
 #End Region
 
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmAccObservViewNew
     Inherits XtraForm
 
@@ -181,7 +181,7 @@ Partial Friend Class frmAccObservViewNew
     End Sub
 
     Private Sub FromAsstant_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles FromAsstant.DropDownOpened
-        FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim fm As frmAccTreeview = FromAsstant.DropDownForm
         fm._Type = 4
     End Sub
@@ -223,7 +223,7 @@ Partial Friend Class frmAccObservViewNew
     End Sub
 
     Private Sub ToAsstant_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToAsstant.DropDownOpened
-        ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim fm As frmAccTreeview = ToAsstant.DropDownForm
         fm._Type = 4
     End Sub
@@ -259,7 +259,7 @@ Partial Friend Class frmAccObservViewNew
     End Sub
 
     Private Sub FromTotal_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles FromTotal.DropDownOpened
-        FromTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim fm As frmAccTreeview = FromTotal.DropDownForm
         fm._Type = 3
     End Sub
@@ -296,7 +296,7 @@ Partial Friend Class frmAccObservViewNew
     End Sub
 
     Private Sub ToTotal_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToTotal.DropDownOpened
-        ToTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim fm As frmAccTreeview = ToTotal.DropDownForm
         fm._Type = 3
     End Sub

@@ -2,7 +2,7 @@ Imports AcountExplorer.Tools
 
 Imports JMPUB
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmDocumentRecodring
     Inherits DevExpress.XtraEditors.XtraForm
     Dim _DocType As Short
@@ -11,17 +11,10 @@ Partial Friend Class frmDocumentRecodring
     Dim DocModFlag As Boolean ''//////////// Check Current Doc. And Sum Cost <> Total Cost
     Dim Cstate As JMPUB.Pub1.enmFormState
     Dim DocDate As Integer
-    Dim A_AccDocuments As DataView
-    Dim A_AccDocItems As DataView
-    Dim RSDetailAccCode3 As DataView
-    Dim A_AstDsc As DataView
     Dim A_AstDsc_Open As Boolean
-    Dim A_DetailAccIdent As DataView
     Dim A_DetailAccIdent_Open As Boolean
     Dim RSDetailAccCode As DataView
     Dim m_ArticleDesc As String
-    Dim collock() As Boolean
-    Dim ColFlags() As Boolean
     Dim HelpFlag As Boolean
     Dim _srchArticle As String
     Dim _IdRow As Decimal
@@ -80,17 +73,17 @@ Partial Friend Class frmDocumentRecodring
         If Trim(TempDocNo.Text) <> "جديد" And Trim(TempDocNo.Text) <> "" Then
             RSDetailAccCode3 = New DataView(JMPUB.SQLLib.UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " and DetailAccCode3 > 0", "", Nothing, "", 0, 200, False, 3600))
             If RSDetailAccCode3.Count <> 0 Then
-                fgList.Cols.Item(3).Visible = True
-                fgList.Cols.Item(4).Visible = True
-                fgList.Cols.Item(5).Visible = True
+                fgList.ColHidden(3) = False
+                fgList.ColHidden(4) = False
+                fgList.ColHidden(5) = False
             Else
                 RSDetailAccCode = New DataView(JMPUB.SQLLib.UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " and DetailAccCode > 0", "", Nothing, "", 0, 200, False, 3600))
                 If RSDetailAccCode.Count <> 0 Then
-                    fgList.Cols.Item(4).Visible = True
-                    fgList.Cols.Item(5).Visible = False
+                    fgList.ColHidden(4) = False
+                    fgList.ColHidden(5) = True
                 Else
-                    fgList.Cols.Item(4).Visible = False
-                    fgList.Cols.Item(5).Visible = False
+                    fgList.ColHidden(4) = True
+                    fgList.ColHidden(5) = True
                 End If
             End If
         End If

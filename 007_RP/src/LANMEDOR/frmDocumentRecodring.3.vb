@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmDocumentRecodring
     Inherits DevExpress.XtraEditors.XtraForm
 

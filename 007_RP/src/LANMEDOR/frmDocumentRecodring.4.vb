@@ -6,7 +6,7 @@ Imports JMPUB.Pub1
 Imports C1.Win.C1FlexGrid.Classic
 Imports Telerik.WinControls.UI
 
-Namespace LANMEDOR
+Namespace RP
 Partial Class frmDocumentRecodring
     Inherits DevExpress.XtraEditors.XtraForm
 

@@ -13,7 +13,7 @@ Imports DevExpress.XtraPrinting
 Imports System.Text
 Imports DevExpress.XtraCharts
 Imports DevExpress.Utils.Menu
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmDocumentRecodring
 	Inherits DevExpress.XtraEditors.XtraForm
 	
@@ -133,10 +133,10 @@ Partial Friend Class frmDocumentRecodring
     End Sub
 
     Private Sub LblKol_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblKol.MouseDoubleClick
-        If Pub1.objConnect.SystemCode = mduPublic.enmSystemCode.ds_Financial Then
-            LblKol.DropDownFormClassName = "Mali.frmAccOverViewPop"
+        If Pub1.objConnect.SystemCode = Pub1.enmSystemCode.ds_Financial Then
+            LblKol.DropDownFormClassName = "RP.frmAccOverViewPop"
         Else
-            LblKol.DropDownFormClassName = "LANMEDOR.frmAccOverViewPop"
+            LblKol.DropDownFormClassName = "RP.frmAccOverViewPop"
         End If
 
     End Sub
@@ -468,16 +468,6 @@ Partial Friend Class frmDocumentRecodring
         End If
     End Sub
 
-    ''' <summary>
-    ''' Text that IsNumeric rejects becomes "0" so it can be placed into SQL as a number.
-    ''' </summary>
-    Private Function SqlNumber(ByVal Value As String) As String
-        If IsNumeric(Value) Then
-            Return Value
-        End If
-        Return "0"
-    End Function
-
     Private Sub TglDocType_Toggled(ByVal sender As Object, ByVal e As System.EventArgs) Handles TglDocType.Toggled
         If TglDocType.IsOn = True Then
             ' On maps to 0 and off to 1.
@@ -491,11 +481,11 @@ Partial Friend Class frmDocumentRecodring
     Private Sub LblKol_ModalButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblCost.ModalButtonClick, LblDet.ModalButtonClick, LblAst.ModalButtonClick, LblKol.ModalButtonClick, lblDetailCode3.ModalButtonClick
         ' The financial system uses the Mali overview form and every other system the LANMEDOR one.
         ' This is set before DropDownForm is read below.
-        If Pub1.objConnect.SystemCode = mduPublic.enmSystemCode.ds_Financial Then
-            CodeDropDown.DropDownFormClassName = "Mali.frmOverView"
+        If Pub1.objConnect.SystemCode = Pub1.enmSystemCode.ds_Financial Then
+            CodeDropDown.DropDownFormClassName = "RP.frmOverView"
 
         Else
-            CodeDropDown.DropDownFormClassName = "LANMEDOR.frmOverView"
+            CodeDropDown.DropDownFormClassName = "RP.frmOverView"
 
 
         End If

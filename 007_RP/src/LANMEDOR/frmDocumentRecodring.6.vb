@@ -1,7 +1,7 @@
 Imports C1.Win.C1FlexGrid.Classic
 Imports JMPUB
 
-Namespace LANMEDOR
+Namespace RP
 Partial Class frmDocumentRecodring
     Inherits DevExpress.XtraEditors.XtraForm
 

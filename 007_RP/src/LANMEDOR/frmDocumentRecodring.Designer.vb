@@ -1,4 +1,4 @@
-Namespace LANMEDOR
+Namespace RP
 Partial Class frmDocumentRecodring
 	Inherits DevExpress.XtraEditors.XtraForm
 #Region "Windows Form Designer generated code "

@@ -1,4 +1,4 @@
-Namespace LANMEDOR
+Namespace RP
 Partial Friend Class frmDocumentRecodring
     Inherits DevExpress.XtraEditors.XtraForm
 

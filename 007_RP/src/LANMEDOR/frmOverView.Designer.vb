@@ -1,4 +1,4 @@
-Namespace LANMEDOR
+Namespace RP
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmOverView
     Inherits C1.Win.C1Input.DropDownForm

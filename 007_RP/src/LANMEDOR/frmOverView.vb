@@ -1,6 +1,6 @@
 Imports JMPUB.Pub1
 Imports C1.Win.C1FlexGrid.Classic
-Namespace LANMEDOR
+Namespace RP
 Partial Public Class frmOverView
     ''' <summary>
     ''' The caller sets these fields before the form opens. _StrDocDate fills mskDate on every
@@ -15,7 +15,7 @@ Partial Public Class frmOverView
     ''' <summary>
     ''' Data is reloaded on every open, and the date box is shown only for the to-date choice.
     ''' </summary>
-    Private Sub frmOverView_Open(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Open
+    Private Sub frmOverView_Open(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Dim strmsg As String = ""
         Call Clear()
         If RadType.SelectedIndex = 0 Then

@@ -1,4 +1,4 @@
-Namespace LANMEDOR
+Namespace RP
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmSearchDocument
 #Region "Windows Form Designer generated code "
@@ -300,7 +300,7 @@ Partial Class frmSearchDocument
         '
         Me.ToAsstant.DisplayFormat.FormatType = CType(10, C1.Win.C1Input.FormatTypeEnum)
         Me.ToAsstant.DisplayFormat.Inherit = CType(216, C1.Win.C1Input.FormatInfoInheritFlags)
-        Me.ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.ToAsstant.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.ToAsstant.Location = New System.Drawing.Point(6, 68)
         Me.ToAsstant.Name = "ToAsstant"
@@ -313,7 +313,7 @@ Partial Class frmSearchDocument
         '
         Me.FromAsstant.DisplayFormat.FormatType = CType(10, C1.Win.C1Input.FormatTypeEnum)
         Me.FromAsstant.DisplayFormat.Inherit = CType(216, C1.Win.C1Input.FormatInfoInheritFlags)
-        Me.FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.FromAsstant.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.FromAsstant.Location = New System.Drawing.Point(233, 66)
         Me.FromAsstant.Name = "FromAsstant"

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
-Namespace LANMEDOR
+Namespace RP
 Friend Class frmSearchDocument
 	Inherits DevExpress.XtraEditors.XtraForm
 	
@@ -544,7 +544,7 @@ Friend Class frmSearchDocument
     End Sub
 
     Private Sub FromAsstant_DropDownOpened(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FromAsstant.DropDownOpened
-        FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frm As frmAccTreeview
         ' The drop-down form is set to level-two accounts every time it opens.
         frm = FromAsstant.DropDownForm
@@ -590,7 +590,7 @@ Friend Class frmSearchDocument
     End Sub
 
     Private Sub ToAsstant_DropDownOpened(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToAsstant.DropDownOpened
-        ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frm As frmAccTreeview
         frm = ToAsstant.DropDownForm
         frm._Type = JMPUB.Pub1.EnmAccLevel.Level2

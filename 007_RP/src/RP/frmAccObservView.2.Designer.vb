@@ -38,22 +38,9 @@ Partial Class frmAccObservView
     Private WithEvents GStrDocDate As DevExpress.XtraGrid.Columns.GridColumn
     Private WithEvents RPCHKTOTAL As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
-    Friend WithEvents ChkSodZian As CheckBox
-    Friend WithEvents Opcode As ComboBox
     Public WithEvents Label14 As Label
     Public WithEvents Label4 As Label
-    Public WithEvents FromCost As TextBox
     Public WithEvents Label3 As Label
-    Public WithEvents _ssdoctype_0 As RadioButton
-    Public WithEvents _ssdoctype_1 As RadioButton
-    Public WithEvents EDocDate As MaskedTextBox
-    Public WithEvents LblGFCost As Label
-    Public WithEvents SDocDate As MaskedTextBox
     Public WithEvents Label2 As Label
-    Public WithEvents ToDetail As TextBox
-    Public WithEvents FromDetail As TextBox
-    Friend WithEvents ToAsstant As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents ToTotal As C1.Win.C1Input.C1DropDownControl
-    Public WithEvents LblGFDet As Label
 End Class
 End Namespace

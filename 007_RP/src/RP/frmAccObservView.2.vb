@@ -342,7 +342,7 @@ Partial Friend Class frmAccObservView
     Private Sub FromAsstant_DropDownOpened(ByVal sender As Object, ByVal e As EventArgs) Handles FromAsstant.DropDownOpened
         ' The class name must be set before DropDownForm is read, because that form is cast to
         ' frmAccTreeview and the cast fails for any other class.
-        FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         With CType(FromAsstant.DropDownForm, frmAccTreeview)
             ._Type = EnmAccLevel.mAsstant
         End With

@@ -9,10 +9,6 @@ Partial Class frmAccObservViewNew
     Friend WithEvents C1DockingTab2 As C1.Win.C1Command.C1DockingTab
     Friend WithEvents AstTab As C1.Win.C1Command.C1DockingTabPage
     Public WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Public WithEvents txtrs As System.Windows.Forms.TextBox
-    Public WithEvents SumCredPrice As System.Windows.Forms.TextBox
-    Public WithEvents SumDebtPrice As System.Windows.Forms.TextBox
-    Public WithEvents SumRemain As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Public WithEvents cmdChap As System.Windows.Forms.Button
     Public WithEvents cmdShowDoc As System.Windows.Forms.Button
@@ -26,14 +22,10 @@ Partial Class frmAccObservViewNew
     Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents BookSource As System.Windows.Forms.BindingSource
 
-    Private WithEvents printingSystem1 As DevExpress.XtraPrinting.PrintingSystem
 
     Public WithEvents cmdChapF As System.Windows.Forms.Button
 
-    Private WithEvents AllTotalPageGrid As DevExpress.XtraGrid.GridControl
-    Private WithEvents AllTotalPageView As DevExpress.XtraGrid.Views.Grid.GridView
 
     Private WithEvents GCredPrice As DevExpress.XtraGrid.Columns.GridColumn
     Private WithEvents GDebtPrice As DevExpress.XtraGrid.Columns.GridColumn
@@ -42,19 +34,9 @@ Partial Class frmAccObservViewNew
     Private WithEvents GStrDocDate As DevExpress.XtraGrid.Columns.GridColumn
     Private WithEvents RPCHKTOTAL As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents ChkSodZian As System.Windows.Forms.CheckBox
     Public WithEvents Label14 As System.Windows.Forms.Label
     Public WithEvents Label4 As System.Windows.Forms.Label
-    Public WithEvents FromCost As System.Windows.Forms.TextBox
     Public WithEvents Label3 As System.Windows.Forms.Label
-    Public WithEvents _ssdoctype_0 As System.Windows.Forms.RadioButton
-    Public WithEvents _ssdoctype_1 As System.Windows.Forms.RadioButton
-    Public WithEvents EDocDate As System.Windows.Forms.MaskedTextBox
-    Public WithEvents LblGFCost As System.Windows.Forms.Label
-    Public WithEvents SDocDate As System.Windows.Forms.MaskedTextBox
     Public WithEvents Label2 As System.Windows.Forms.Label
-    Public WithEvents ToDetail As System.Windows.Forms.TextBox
-    Public WithEvents FromDetail As System.Windows.Forms.TextBox
-    Friend WithEvents ToAsstant As C1.Win.C1Input.C1DropDownControl
 End Class
 End Namespace

@@ -10,27 +10,14 @@ Partial Friend Class frmAccObservViewNew
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Windows Form Designer generated code "
-    Public WithEvents LblGFDet As System.Windows.Forms.Label
-    Public WithEvents FinancYear As System.Windows.Forms.TextBox
     Public WithEvents Label1 As System.Windows.Forms.Label
-    Public WithEvents LblGTTot As System.Windows.Forms.Label
-    Public WithEvents LblGFAst As System.Windows.Forms.Label
-    Public WithEvents LblGTDet As System.Windows.Forms.Label
-    Public WithEvents ToCost As System.Windows.Forms.TextBox
-    Public WithEvents DetailDesc As System.Windows.Forms.TextBox
     Public WithEvents Label13 As System.Windows.Forms.Label
     Public WithEvents Label15 As System.Windows.Forms.Label
     Public WithEvents Label16 As System.Windows.Forms.Label
-    Public WithEvents ArticleDesc As System.Windows.Forms.TextBox
-    Public WithEvents LblGTCost As System.Windows.Forms.Label
-    Public WithEvents LblGTAst As System.Windows.Forms.Label
     Public WithEvents cmdExit As System.Windows.Forms.Button
     Public WithEvents cmdFieldRet As System.Windows.Forms.Button
     Public WithEvents CmdResetDef As System.Windows.Forms.Button
-    Public WithEvents LblGFTot As System.Windows.Forms.Label
     Public WithEvents CmdExpExcel As System.Windows.Forms.Button
-    Private WithEvents SystemID As DevExpress.XtraEditors.CheckedComboBoxEdit
-    Private WithEvents Opcode As DevExpress.XtraEditors.CheckedComboBoxEdit
 #End Region
 
     Public Sub outcall_Conditions(ByRef OForm As System.Windows.Forms.Form, ByVal pdtype As Short, ByVal StrWhere As String, ByVal StrCode As String)

@@ -438,7 +438,7 @@ Partial Class frmAccObservViewNew
         Me.ToAsstant.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.NumericCurrency
         Me.ToAsstant.DisplayFormat.Inherit = CType(216, C1.Win.C1Input.FormatInfoInheritFlags)
         Me.ToAsstant.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.ToAsstant.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.ToAsstant.Location = New System.Drawing.Point(94, 31)
         Me.ToAsstant.Name = "ToAsstant"
@@ -458,7 +458,7 @@ Partial Class frmAccObservViewNew
         Me.ToTotal.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.NumericCurrency
         Me.ToTotal.DisplayFormat.Inherit = CType(216, C1.Win.C1Input.FormatInfoInheritFlags)
         Me.ToTotal.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ToTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.ToTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.ToTotal.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.ToTotal.Location = New System.Drawing.Point(434, 31)
         Me.ToTotal.Name = "ToTotal"
@@ -521,7 +521,7 @@ Partial Class frmAccObservViewNew
         Me.FromTotal.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.NumericCurrency
         Me.FromTotal.DisplayFormat.Inherit = CType(216, C1.Win.C1Input.FormatInfoInheritFlags)
         Me.FromTotal.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FromTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.FromTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.FromTotal.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.FromTotal.Location = New System.Drawing.Point(604, 31)
         Me.FromTotal.Name = "FromTotal"
@@ -556,7 +556,7 @@ Partial Class frmAccObservViewNew
         Me.FromAsstant.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.NumericCurrency
         Me.FromAsstant.DisplayFormat.Inherit = CType(216, C1.Win.C1Input.FormatInfoInheritFlags)
         Me.FromAsstant.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.FromAsstant.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.FromAsstant.Location = New System.Drawing.Point(264, 31)
         Me.FromAsstant.Name = "FromAsstant"

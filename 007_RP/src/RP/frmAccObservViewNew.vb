@@ -7,19 +7,12 @@ Partial Friend Class frmAccObservViewNew
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Public ToolTip1 As System.Windows.Forms.ToolTip
 
     ''' <summary>
     ''' A VB6 compatibility array raises one shared event for all its radio buttons and passes the
     ''' member's index, so handlers must branch on that index.
     ''' </summary>
     Public WithEvents ssdoctype As Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray
-    Friend WithEvents ToTotal As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents FromTotal As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents FromAsstant As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents ChkFirstDoc As System.Windows.Forms.CheckBox
-    Friend WithEvents ChkRemain As System.Windows.Forms.CheckBox
-    Friend WithEvents ChkEndDoc As System.Windows.Forms.CheckBox
     Friend WithEvents GCredRemindInline As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GDebtRemindInline As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GRemindInline As DevExpress.XtraGrid.Columns.GridColumn
@@ -27,8 +20,6 @@ Partial Friend Class frmAccObservViewNew
     Private UserAcR As Pub1.typAccess
     Private ExitForm As Boolean
 
-    Private TmpFcost As String
-    Private TmpTcost As String
     ''' <summary>
     ''' The debit and credit remainder constants are Short and differ by one. Any code that pairs
     ''' them relies on that order, so change them together.
@@ -37,8 +28,6 @@ Partial Friend Class frmAccObservViewNew
     Private Const clRemainCred As Short = 6
 
     Private Rand As Short 'نوع تراز 1-می بینه 2- کی از 3-تا برای جداول
-    Private _pdtype As Short 'عادی-اختتامیه-افتتاحیه
-    Private DocType As Short 'نوع سند  سند ها خلاصه
     Private sodzian As Short
     Private firstdoc As Short
     Private Enddoc As Short
@@ -47,8 +36,6 @@ Partial Friend Class frmAccObservViewNew
     ''' then throws.
     ''' </summary>
     Private Remain() As Decimal     'سطر آخر مانده در هر صفحه
-    Private _StrClause As String
-    Private _CodeStr As String
     ''' <summary>
     ''' These dictionaries are created with the form, so the constructor and any later code always
     ''' find them non-Nothing. Entries accumulate, so they must be cleared before a new inquiry

@@ -84,11 +84,9 @@ Partial Friend Class frmAccOverViewPop
     ''' These range and filter values start as Nothing, not as empty strings, until something
     ''' assigns them.
     ''' </summary>
-    Private _Opcode As String
     ''' <summary>
     ''' A Short field starts at 0 until something assigns it.
     ''' </summary>
-    Private _docType As Short
 
 End Class
 End Namespace

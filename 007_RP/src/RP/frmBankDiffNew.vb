@@ -150,7 +150,7 @@ BadError:
 
     Private Sub StrCheqDate1_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles StrCheqDate1.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        Call PrgKeyPress(KeyAscii, DateType)
+        Call PrgKeyPress(KeyAscii, mduRS.KeyMode.PrgDate)
         eventArgs.KeyChar = Chr(KeyAscii)
         ' PrgKeyPress sets KeyAscii to 0 to reject a key, and Handled then drops it.
         If KeyAscii = 0 Then
@@ -169,7 +169,7 @@ BadError:
 
     Private Sub StrCheqDate2_KeyPress(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles StrCheqDate2.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        Call PrgKeyPress(KeyAscii, DateType)
+        Call PrgKeyPress(KeyAscii, mduRS.KeyMode.PrgDate)
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True
@@ -242,7 +242,7 @@ BadError:
                 System.Windows.Forms.KeyPressEventArgs) Handles txtFirstMan.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
 
-        Call PrgKeyPress(KeyAscii, NumType)
+        Call PrgKeyPress(KeyAscii, mduRS.KeyMode.Numeric)
         eventArgs.KeyChar = Chr(KeyAscii)
         If KeyAscii = 0 Then
             eventArgs.Handled = True

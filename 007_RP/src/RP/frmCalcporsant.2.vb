@@ -37,7 +37,6 @@ Partial Class frmCalcporsant
     ''' This runs as a field initializer, before the constructor body and InitializeComponent,
     ''' giving each form instance its own editor separate from ContainerEdit.
     ''' </summary>
-    Dim ConGridEdit As RepositoryItemPopupContainerEdit = New RepositoryItemPopupContainerEdit
 
 #End Region
 

@@ -108,7 +108,8 @@ Partial Friend Class frmCalcporsant
     Dim TblPSante As DataTable
     Dim TblPrevMonth As DataTable
     Dim DocTable As DataTable
+    Dim Finit As Boolean
 #End Region
-    Friend WithEvents ConGridEdit As RepositoryItemPopupContainerEdit
+    Friend WithEvents ConGridEdit As RepositoryItemPopupContainerEdit = New RepositoryItemPopupContainerEdit
 End Class
 End Namespace

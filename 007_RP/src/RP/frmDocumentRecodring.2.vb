@@ -16,16 +16,6 @@ Partial Friend Class frmDocumentRecodring
     ''' </summary>
     Public WithEvents txtTemp As System.Windows.Forms.TextBox
     Public WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Public WithEvents cmbDocStatus As System.Windows.Forms.ComboBox
-    Public WithEvents txtUserName As System.Windows.Forms.TextBox
-    Public WithEvents TotalDocNo As System.Windows.Forms.TextBox
-    Public WithEvents AlDocNo As System.Windows.Forms.TextBox
-    Public WithEvents TempDocNo As System.Windows.Forms.TextBox
-    Public WithEvents DocDesc As System.Windows.Forms.TextBox
-    Public WithEvents FinancYear As System.Windows.Forms.TextBox
-    Public WithEvents dtpLogin As System.Windows.Forms.MaskedTextBox
-    Public WithEvents txtSysDesc As System.Windows.Forms.TextBox
-    Public WithEvents lblDocStatus As System.Windows.Forms.Label
     Public WithEvents Line1 As System.Windows.Forms.Label
     Public WithEvents Label7 As System.Windows.Forms.Label
     Public WithEvents Label5 As System.Windows.Forms.Label
@@ -38,27 +28,14 @@ Partial Friend Class frmDocumentRecodring
     Public WithEvents sep As System.Windows.Forms.ToolStripSeparator
     Public WithEvents TExit As System.Windows.Forms.ToolStripButton
     Public WithEvents Seperate1 As System.Windows.Forms.ToolStripSeparator
-    Public WithEvents Issu As System.Windows.Forms.ToolStripButton
-    Public WithEvents TLoad As System.Windows.Forms.ToolStripButton
-    Public WithEvents Del As System.Windows.Forms.ToolStripButton
     Public WithEvents _Toolbar1_Button6 As System.Windows.Forms.ToolStripSeparator
     Public WithEvents _Toolbar1_Button7 As System.Windows.Forms.ToolStripButton
-    Public WithEvents PreSave As System.Windows.Forms.ToolStripButton
-    Public WithEvents SaveAs As System.Windows.Forms.ToolStripButton
-    Public WithEvents MyIssu As System.Windows.Forms.ToolStripButton
-    Public WithEvents dsd As System.Windows.Forms.ToolStripButton
     Public WithEvents Timer1 As System.Windows.Forms.Timer
-    Public WithEvents Remain As System.Windows.Forms.TextBox
-    Public WithEvents SumCredPrice As System.Windows.Forms.TextBox
-    Public WithEvents SumDebtPrice As System.Windows.Forms.TextBox
     Public WithEvents Label9 As System.Windows.Forms.Label
     Public WithEvents Label8 As System.Windows.Forms.Label
     Public WithEvents Frame3 As DevExpress.XtraEditors.GroupControl
-    Public WithEvents cmdNew As System.Windows.Forms.Button
-    Public WithEvents cmdSave As System.Windows.Forms.Button
     Public WithEvents cmdExit As System.Windows.Forms.Button
     Public WithEvents Frame1 As DevExpress.XtraEditors.GroupControl
-    Public WithEvents AccDesc As System.Windows.Forms.Label
     Public WithEvents Frame5 As DevExpress.XtraEditors.GroupControl
     Public WithEvents Report1 As AxCrystal.AxCrystalReport
 

@@ -118,9 +118,9 @@ Partial Friend Class frmDocumentRecodring
                 Select Case eventArgs.Col
                     Case 1
                         If Pub1.objConnect.SystemCode = Pub1.enmSystemCode.Mali Then
-                            Astdropdown.DropDownFormClassName = "Mali.frmAccTreeview"
+                            Astdropdown.DropDownFormClassName = "Sale.frmAccTreeview"
                         Else
-                            Astdropdown.DropDownFormClassName = "RP.frmAccTreeview"
+                            Astdropdown.DropDownFormClassName = "Sale.frmAccTreeview"
                         End If
 
                         Dim frm As frmAccTreeview = CType(Astdropdown.DropDownForm, frmAccTreeview)

@@ -10,7 +10,6 @@ Partial Friend Class frmDocumentRecodring
     Inherits DevExpress.XtraEditors.XtraForm
 
 
-    Public WithEvents crsDocAnalyz As AxCrystal.AxCrystalReport
 
 #Region " Code created by application "
 

@@ -14,53 +14,13 @@ Partial Friend Class frmDocumentRecodring
 
     Public ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents txtDetailCode1 As Telerik.WinControls.UI.RadAutoCompleteBox
-    Friend WithEvents txtWaitMsg As System.Windows.Forms.TextBox
-    Friend WithEvents SSCommand1 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents label10 As System.Windows.Forms.ToolStripTextBox
-    Friend WithEvents SSCommand2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents cmdMoveFilter As System.Windows.Forms.ToolStripButton
-    Friend WithEvents CmdRmvFilter As System.Windows.Forms.ToolStripButton
-    Friend WithEvents Astdropdown As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents LblCost As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents LblDet As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents LblAst As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents LblKol As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents MultiSaveAs As System.Windows.Forms.ToolStripButton
-    Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents lblDetailCode3 As C1.Win.C1Input.C1DropDownControl
-    Friend WithEvents fgList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
-    Friend WithEvents Toolbar1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents Cmbcostcenter As Telerik.WinControls.UI.RadAutoCompleteBox
-    Friend WithEvents TlbPreDocMan As System.Windows.Forms.ToolStripButton
-    Friend WithEvents MenuDoc As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents MnuAddRow As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MnuCopy As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MnuPaste As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MnuCut As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MnuDel As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MnuUp As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MnuDown As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents txtDocOpCode As System.Windows.Forms.TextBox
-    Friend WithEvents TglDocType As DevExpress.XtraEditors.ToggleSwitch
-    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CmdDocChanges As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CmdAllDocsGrid As System.Windows.Forms.ToolStripButton
-    Friend WithEvents CodeDropDown As C1.Win.C1Input.C1DropDownControl
 
     ''' <summary>
     ''' A Short allows at most 32,767, so this value must stay within that range.
     ''' </summary>
     Const DocOpcode_ As Short = 1000
 
-    Public DocStatus As Short
 
-    Dim _DocType As Short
 
     ''' <summary>
     ''' A Double holds whole numbers exactly only up to 2^53 (9,007,199,254,740,992). Larger
@@ -68,39 +28,23 @@ Partial Friend Class frmDocumentRecodring
     ''' </summary>
     Dim IdAutoDoc_ As Double
 
-    Dim OldUser As Integer
-    Private UserAcR As typAccess
 
-    Dim ExitForm As Boolean
-    Dim WhenExit As Boolean
 
-    Dim activefilter As Boolean
     ''' <summary>
     ''' A Byte only takes 0 to 255. Assigning a value outside that range raises an
     ''' OverflowException.
     ''' </summary>
-    Dim AutoFlag As Byte
     Dim TotAccLoad As Boolean
-    Dim DocModFlag As Boolean
 
-    Dim Cstate As enmFormState
     Dim DocNo As Integer
     Dim NDate As Integer
-    Dim DocDate As Integer
     Dim SqlSt1 As String
     Dim SqlSt2 As String
     Dim RowCounter As Decimal
-    Dim A_AstDsc_Open As Boolean
-    Private A_DetailAccIdent_Open As Boolean
     Dim m_AstCode As String
     Dim m_DetailCode As String
     Private ListAfterColEdit As Boolean
     Private RsAccCondition As DataView
-    Private RSDetailAccCode As DataView
-    Dim m_ArticleDesc As String
-    Private rsAst As DataView
-    Dim eventFlag As Boolean
-    Dim HelpFlag As Boolean
 
     ''' <summary>
     ''' These indices run 0 to 22 with no gaps or repeats. Addressing every one needs 23 slots, so a
@@ -133,11 +77,6 @@ Partial Friend Class frmDocumentRecodring
     Private Const DOC_FILTER_REPORT_ID As Short = 311
     Private FlagShow2 As Boolean
     Private FlagShow3 As Boolean
-    Private Detail1Flag As Boolean
-    Private Detail2Flag As Boolean
-    Private Detail3Flag As Boolean
-    Dim _srchArticle As String
-    Private _IdRow As Decimal
 
 End Class
 End Namespace

@@ -43,8 +43,7 @@ ErrHandler:
 		If JMPUB.SQLLib.CheckAdoErr(Err, ErrLevel) = False Then
 			If JMPUB.SQLLib.CheckVBErr(ErrLevel) = False Then
 				ttl = "CmdSave: Unknown Error! " 'SetMsg
-				If SQLLib.PushErr(ttl, ErrLevel) = False Then
-				End If
+				SQLLib.PushErr(ttl, ErrLevel)
 			End If
 		End If
 ExitProc: 
@@ -53,9 +52,8 @@ ExitProc:
 			TransStarted = False
 		End If
 		ttl = "CmdSAve: Can't Complete The Operations!"
-		If SQLLib.PushErr(ttl, ErrLevel) = False Then
-		End If
-		JMPUB.DevTools.QueryErrors(False)
+		SQLLib.PushErr(ttl, ErrLevel)
+		DevTools.QueryErrors(False)
 	End Sub
 	Private Function f_save(ByRef ErrLevel As Short, ByVal OwnTrans As IDbTransaction) As Boolean
 		f_save = False
@@ -129,8 +127,7 @@ ErrHandler:
 		If JMPUB.SQLLib.CheckAdoErr(Err, ErrLevel) = False Then
 			If JMPUB.SQLLib.CheckVBErr(ErrLevel) = False Then
 				stm = "CmdSave: Unknown Error! " 'SetMsg
-				If SQLLib.PushErr(stm, ErrLevel) = False Then
-				End If
+				SQLLib.PushErr(stm, ErrLevel)
 			End If
 		End If
 	End Function

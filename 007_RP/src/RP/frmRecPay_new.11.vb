@@ -48,7 +48,7 @@ Partial Class frmRecPay_new
                            Optional ByRef F23 As String = "", Optional ByRef F24 As String = "", Optional ByRef F25 As String = "", _
                            Optional ByRef OwnTrans As IDbTransaction = Nothing) As Boolean
 
-        SqlError = -1
+        JMPUB.SQLLib.SqlError = -1
         On Error GoTo Err
 
         SaveFG = False
@@ -146,7 +146,7 @@ Partial Class frmRecPay_new
             End If
         Next
 
-        SqlError = 0
+        JMPUB.SQLLib.SqlError = 0
         SaveFG = True
         Exit Function
 

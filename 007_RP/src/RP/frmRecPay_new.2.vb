@@ -20,6 +20,7 @@ Partial Friend Class frmRecPay_new
     Dim Cstate As Byte    ' current state of add/modify/delete processes
     Dim TDocYear As String
     Dim TDocNo As Integer
+    Dim BaseDetailNo As Short
 
     Public idAutoDoc As Integer
 

@@ -102,7 +102,7 @@ Namespace RP
             If JMPUB.Pub1.SystemID = 4 Then
 
                 ' The drop-down forms are named by class name only when SystemID is 4.
-                RPDsc.DropDownFormClassName = "RP.frmAccTreeview"
+                RPDsc.DropDownFormClassName = "Sale.frmAccTreeview"
                 CmbCheqGrp.DropDownFormClassName = "RP.frmCheqDef"
 
             ElseIf JMPUB.Pub1.SystemID = 1 Then

@@ -64,6 +64,7 @@ Partial Class frmRecPay_new
     Public WithEvents DetailCode2 As System.Windows.Forms.TextBox
     Public WithEvents DetailDesc2 As System.Windows.Forms.ComboBox
     Public WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Public ToolTip1 As System.Windows.Forms.ToolTip
     Public WithEvents lblRPPerson As System.Windows.Forms.Label
     Public WithEvents Detail2Colon As System.Windows.Forms.Label
     Public WithEvents lblDetail2 As System.Windows.Forms.Label

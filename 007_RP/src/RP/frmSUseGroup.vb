@@ -92,7 +92,7 @@ Err1:
     End Sub
 
     Private Sub txtGroupCode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtGroupCode.Enter
-        CType(System.Windows.Forms.Application.OpenForms.Item("frmMain"), RP.frmMain).SetsbMain("F2:  جستجو روي شرح كالا")
+        CType(System.Windows.Forms.Application.OpenForms.Item("frmMain"), frmMain).SetsbMain("F2:  جستجو روي شرح كالا")
     End Sub
 
     ''' <summary>
@@ -259,11 +259,11 @@ Err1:
 		FirstFloaded = True
 	End Sub
     Private Sub GroupCode_GotFocus()
-        CType(System.Windows.Forms.Application.OpenForms.Item("frmMain"), RP.frmMain).SetsbMain("F2:  جستجو روي شرح كالا")
+        CType(System.Windows.Forms.Application.OpenForms.Item("frmMain"), frmMain).SetsbMain("F2:  جستجو روي شرح كالا")
     End Sub
 
     Private Sub GroupCode_LostFocus()
-        CType(System.Windows.Forms.Application.OpenForms.Item("frmMain"), RP.frmMain).SetsbMain(JMPUB.Pub1.Buyer_Company)
+        CType(System.Windows.Forms.Application.OpenForms.Item("frmMain"), frmMain).SetsbMain(JMPUB.Pub1.Buyer_Company)
     End Sub
 
     ''' <summary>

@@ -44,7 +44,7 @@ Friend Class frmStatusChange
         Me.Show()
         CFP(Me)
         If objConnect.SystemCode = 4 Then
-            SUse.DropDownFormClassName = "RP.frmAccTreeview"
+            SUse.DropDownFormClassName = "Sale.frmAccTreeview"
         Else
             SUse.DropDownFormClassName = "Sale.frmAccTreeview"
         End If
