@@ -28,7 +28,7 @@ Partial Friend Class frmAccDocuments
                 ' DocDate keeps its previous value.
                 If Val(FinancYear.Text) = JMPUB.Pub1.objYear.Financyear Then
 
-                    DocDate = JMPUB.DateConvert.DtoN(JMPUB.Pub1.curDate())
+                    DocDate = JMPUB.DateConvert.DtoN(JMPUB.Pub1.curDate)
                 Else
 
                 End If
@@ -311,7 +311,7 @@ L1:
         ' result.
         Dsc_Srch.fvpDesc = ""
 
-        Dim frmReportGenerator As New Mali.frmReportGenerator
+        Dim frmReportGenerator As New InvAcc.frmReportGenerator
         frmReportGenerator.callerForm = Me
         frmReportGenerator.outcall(311, True, "فيلتر سندها", Nothing, "", True, "", False)
         If Dsc_Srch.fvpDesc = "" Then

@@ -206,11 +206,11 @@ Partial Friend Class frmAccDocuments
         A_AccDocuments = New DataView(JMPUB.SQLLib.UseX("A_AccDocuments", "FinancYear = " & JMPUB.Pub1.objYear.Financyear & " AND TempDocNo = " & CStr(Val(TempDocNo.Text)), Nothing, "", 0, 200, False, 3600))
         Dim check As Boolean
         check = False
-        time = Timer
+        time = DateAndTime.Timer
         ' The number of a new voucher may be taken by another user between reading the maximum and
         ' saving, so the row write is retried for up to 5 seconds of Timer before save gives up
         ' and returns False.
-        Do While check = False And (Timer - time) < 5
+        Do While check = False And (DateAndTime.Timer - time) < 5
             With A_AccDocuments
                 If Cstate = JMPUB.Pub1.enmFormState.Add Then
                     .AddNew()
@@ -256,7 +256,7 @@ Partial Friend Class frmAccDocuments
                 TempDocNo.Text = TempDocNo.Text + 1
 
                 'change Text in status bar
-                Dim frm = CType(System.Windows.Forms.Application.OpenForms("frmMain"), Mali.frmMain)
+                Dim frm = CType(System.Windows.Forms.Application.OpenForms("frmMain"), InvAcc.frmMain)
                 frm.SetsbMain("...چند ثانيه صبر كنيد")
 
                 Err.Clear()

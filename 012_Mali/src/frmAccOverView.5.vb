@@ -62,7 +62,7 @@ Partial Friend Class frmAccOverView
     Private Sub FromAsstant_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles FromAsstant.DropDownOpened
         ' The class name is set on every open, then the tree form is limited to this account level
         ' before it shows.
-        FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frm As frmAccTreeview = FromAsstant.DropDownForm
         frm._Type = EnmAccLevel.معین
     End Sub
@@ -102,7 +102,7 @@ Partial Friend Class frmAccOverView
     End Sub
 
     Private Sub ToAsstant_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToAsstant.DropDownOpened
-        ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frm As frmAccTreeview = ToAsstant.DropDownForm
         frm._Type = EnmAccLevel.معین
     End Sub
@@ -135,7 +135,7 @@ Partial Friend Class frmAccOverView
     End Sub
 
     Private Sub FromTotal_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles FromTotal.DropDownOpened
-        FromTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        FromTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frm As frmAccTreeview = FromTotal.DropDownForm
         frm._Type = EnmAccLevel.كل
     End Sub
@@ -169,7 +169,7 @@ Partial Friend Class frmAccOverView
     End Sub
 
     Private Sub ToTotal_DropDownOpened(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToTotal.DropDownOpened
-        ToTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        ToTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Dim frm As frmAccTreeview = ToTotal.DropDownForm
         frm._Type = EnmAccLevel.كل
     End Sub

@@ -526,7 +526,7 @@ Partial Class frmAccOverView
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimStart) _
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimEnd), C1.Win.C1Input.FormatInfoInheritFlags)
         Me.ToAsstant.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ToAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.ToAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.ToAsstant.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.ToAsstant.Location = New System.Drawing.Point(94, 39)
         Me.ToAsstant.Name = "ToAsstant"
@@ -547,7 +547,7 @@ Partial Class frmAccOverView
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimStart) _
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimEnd), C1.Win.C1Input.FormatInfoInheritFlags)
         Me.ToTotal.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ToTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.ToTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.ToTotal.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.ToTotal.Location = New System.Drawing.Point(434, 39)
         Me.ToTotal.Name = "ToTotal"
@@ -611,7 +611,7 @@ Partial Class frmAccOverView
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimStart) _
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimEnd), C1.Win.C1Input.FormatInfoInheritFlags)
         Me.FromTotal.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FromTotal.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.FromTotal.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.FromTotal.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.FromTotal.Location = New System.Drawing.Point(604, 39)
         Me.FromTotal.Name = "FromTotal"
@@ -647,7 +647,7 @@ Partial Class frmAccOverView
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimStart) _
             Or C1.Win.C1Input.FormatInfoInheritFlags.TrimEnd), C1.Win.C1Input.FormatInfoInheritFlags)
         Me.FromAsstant.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FromAsstant.DropDownFormClassName = "Mali.frmAccTreeview"
+        Me.FromAsstant.DropDownFormClassName = "Sale.frmAccTreeview"
         Me.FromAsstant.ImagePadding = New System.Windows.Forms.Padding(0)
         Me.FromAsstant.Location = New System.Drawing.Point(264, 39)
         Me.FromAsstant.Name = "FromAsstant"

@@ -25,7 +25,7 @@ Friend Class frmAstOverView
     End Sub
 
     Private Sub cmdChap_Click(sender As Object, e As EventArgs) Handles cmdChap.Click
-        Dim frmReportGenerator As New Mali.frmReportGenerator
+        Dim frmReportGenerator As New InvAcc.frmReportGenerator
 
         ' The same account code is given as both the lower and upper limit, so the report covers
         ' only this general account.
@@ -227,7 +227,7 @@ Friend Class frmAstOverView
     End Sub
 
     Private Sub Cmdsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmdsearch.Click
-        Dim frmSearchDocument As New Mali.frmSearchDocument
+        Dim frmSearchDocument As New RP.frmSearchDocument
         ' The account code plus "00" and "99" spans its sub-accounts, e.g. code 12 gives 1200 to
         ' 1299.
         frmSearchDocument.outcall(SDocDate.Text, EDocDate.Text, TotAccCode.Text & "00", TotAccCode.Text & "99", "000000", "999999999")

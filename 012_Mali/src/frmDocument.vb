@@ -231,7 +231,7 @@ Err_Renamed:
                     Dim FDocument_ As New frmDocumentRecodring()
                     ' Column 6 is the financial year and column 2 the document number. CShort
                     ' raises if the document number is empty or above 32767.
-                    FDocument_.outcall(.TextMatrix(.Row, 6), CShort(.TextMatrix(.Row, 2)), 1, , Me)
+                    FDocument_.outcall(.TextMatrix(.Row, 6), CShort(.TextMatrix(.Row, 2)), 1, "", Me)
                 End With
         End Select
     End Sub
@@ -389,7 +389,7 @@ Err_Renamed:
     End Sub
 
     Private Sub frmDocument_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim FMDIMain1 As Mali.frmMain = System.Windows.Forms.Application.OpenForms.Item("frmMain")
+        Dim FMDIMain1 As InvAcc.frmMain = System.Windows.Forms.Application.OpenForms.Item("frmMain")
         mduRS.SetFormToCenter(FMDIMain1, Me)
         Me.SDocDate.Text = DateConvert.NtoD(Pub1.objYear.StartDate)
         Me.EDocDate.Text = Pub1.curDate

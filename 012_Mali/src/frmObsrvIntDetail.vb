@@ -110,29 +110,29 @@ Friend Class frmObsrvIntDetail
         Dim adcIntDetail As DataTable
         Dim Recordcount As Long
         If SDocDate.Text = "____/__/__" Then
-            Message.Msg("تاريخ ابتداراواردكنيد", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ ابتداراواردكنيد", vbAbortRetryIgnore + vbYesNo)
             SDocDate.Focus()
             Exit Sub
         End If
         If EDocDate.Text = "____/__/__" Then
-            Message.Msg("تاريخ انتهاراواردكنيد", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ انتهاراواردكنيد", vbAbortRetryIgnore + vbYesNo)
             EDocDate.Focus()
             Exit Sub
         End If
         SDate = DateConvert.DtoN(SDocDate.Text)
         EDate = DateConvert.DtoN(EDocDate.Text)
         If SDate < 0 Then
-            Message.Msg("تاريخ ابتداصحيح نيست", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", vbAbortRetryIgnore + vbYesNo)
             SDocDate.Focus()
             Exit Sub
         End If
         If EDate < 0 Then
-            Message.Msg("تاريخ انتهاصحيح نيست", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", vbAbortRetryIgnore + vbYesNo)
             EDocDate.Focus()
             Exit Sub
         End If
         If SDate > EDate Then
-            Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", vbAbortRetryIgnore + vbYesNo)
             EDocDate.Focus()
             Exit Sub
         End If
@@ -140,14 +140,14 @@ Friend Class frmObsrvIntDetail
         ' An empty or non-positive assistant code stops the query. An empty detail code only
         ' clears its description.
         If Len(Trim(AsstantCode.Text)) = 0 Then
-            Message.Msg("حساب معين را وارد كنيد", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("حساب معين را وارد كنيد", vbAbortRetryIgnore + vbYesNo)
             AsstantDesc.Text = ""
             AsstantCode.Focus()
             Exit Sub
         End If
 
         If Tools.IsNormal(AsstantCode.Text) = False Then
-            Message.Msg("حساب معين بايد عدد بزرگتر از صفر باشد", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("حساب معين بايد عدد بزرگتر از صفر باشد", vbAbortRetryIgnore + vbYesNo)
             AsstantCode.Text = ""
             AsstantDesc.Text = ""
             AsstantCode.Focus()
@@ -192,7 +192,7 @@ Friend Class frmObsrvIntDetail
         Debug.Print(MySearch)
         ' With no rows, the previous grid, totals and Remain stay as they were.
         If adcIntDetail.Rows.Count = 0 Then
-            Message.Msg("گردشي براي اين حساب موجود نيست", MsgBoxStyle.OkOnly)
+            JMPUB.Message.Msg("گردشي براي اين حساب موجود نيست", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
         Recordcount = 0
@@ -290,7 +290,7 @@ Friend Class frmObsrvIntDetail
     ''' </summary>
     Private Sub frmObsrvIntDetail_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         If ExitForm Then
-            Message.eMsg(17, MsgBoxStyle.OkOnly)
+            JMPUB.Message.eMsg(17, MsgBoxStyle.OkOnly)
             Me.Close()
         End If
     End Sub

@@ -136,7 +136,7 @@ Friend Class frmTotalDoc
 
             fgList.TextMatrix(fgList.Rows - 1, 4) = CStr(DR("DocDesc"))
             fgList.TextMatrix(fgList.Rows - 1, 1) = CStr(MaxDocNo)
-            fgList.TextMatrix(fgList.Rows - 1, 6) = CStr(AModule.TotalDoc)
+            fgList.TextMatrix(fgList.Rows - 1, 6) = CStr(Rec_Pay.TotalDoc)
             fgList.TextMatrix(fgList.Rows - 1, 3) = CStr(DR("strDocDate"))
         Next DR
         fgList.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect

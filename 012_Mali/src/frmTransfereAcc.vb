@@ -307,7 +307,7 @@ LocalErr:
 		
 		cmdTransfere.Enabled = False
 		For i = 1 To fglist.Rows - 1
-			If fglist.Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = flexChecked Then
+			If fglist.Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = CellCheckedSettings.flexChecked Then
                 fglist.Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = False
 			Else
                 fglist.Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = True
@@ -366,7 +366,7 @@ LocalErr:
         With fglist
 
             For i = 1 To .Rows - 1
-                If .Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = flexChecked Then
+                If .Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = CellCheckedSettings.flexChecked Then
                     Err.Clear()
                     s1 = Trim(.TextMatrix(i, clFinancYear))
                     s2 = Trim(.TextMatrix(i, clTempDocNo))
