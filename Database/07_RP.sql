@@ -1,0 +1,218 @@
+-- RP (007): receipt and payment instruments, their vouchers, cheque statuses, banks, cheque books, and the accounting voucher of a receipt/payment.
+-- RPCode 1 receipt, 2 payment; DevType 1 is the instrument the menu opens (cheque). AstCode is the account the instrument is booked on.
+CREATE TABLE R_Device (
+    DevID smallint NOT NULL PRIMARY KEY,
+    DevName nvarchar(100) NOT NULL,
+    DevType smallint NOT NULL DEFAULT 0,
+    RPCode smallint NOT NULL,
+    AstCode int NULL,
+    DocOpCode int NULL,
+    BaseType smallint NULL,
+    BaseTypeNo smallint NULL,
+    Detail2Type smallint NULL,
+    Detail2Name nvarchar(50) NULL,
+    no1Desc nvarchar(50) NULL,
+    no2Desc nvarchar(50) NULL,
+    dateName nvarchar(50) NULL,
+    TypeDsc nvarchar(100) NULL,
+    IsSayad bit NOT NULL DEFAULT 0,
+    IsChange bit NOT NULL DEFAULT 0,
+    Desc3Flag bit NOT NULL DEFAULT 0,
+    Desc4Flag bit NOT NULL DEFAULT 0,
+    ArzFlag bit NOT NULL DEFAULT 0,
+    CRFileName nvarchar(100) NULL
+)
+GO
+CREATE TABLE R_StatusType (
+    DevID smallint NOT NULL,
+    StatusCode smallint NOT NULL,
+    StatusName nvarchar(100) NOT NULL,
+    initFlag bit NOT NULL DEFAULT 0,
+    DocOpCode int NULL,
+    AstCode int NULL,
+    PRIMARY KEY (DevID, StatusCode)
+)
+GO
+CREATE TABLE RecBank (
+    BankCode int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    BankName nvarchar(100) NOT NULL
+)
+GO
+CREATE TABLE R_RpGroup (
+    RPGroup int NOT NULL PRIMARY KEY,
+    RPGroupDsc nvarchar(100) NOT NULL
+)
+GO
+-- Sources (RPCode 1) and uses (RPCode 2) a row of a voucher is booked against.
+CREATE TABLE RecPayType (
+    RPID int NOT NULL PRIMARY KEY,
+    RPCode smallint NOT NULL,
+    RPDsc nvarchar(100) NOT NULL,
+    AstAccCode int NULL,
+    RPGroup int NULL,
+    MaliatPercent decimal(9,2) NULL,
+    MaliatAstCode int NULL,
+    BaseType smallint NULL,
+    BaseTypeNo smallint NULL,
+    BaseDetailNo smallint NOT NULL DEFAULT 0,
+    DetailNo int NULL
+)
+GO
+CREATE TABLE RecPay (
+    idRP int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FinancYear nvarchar(4) NOT NULL,
+    DevID smallint NOT NULL,
+    ReceiveNo int NOT NULL,
+    GrpRecNo int NULL,
+    RPCode smallint NOT NULL,
+    ReceiveDate int NOT NULL,
+    StrReceiveDate nvarchar(10) NULL,
+    Price decimal(18,0) NOT NULL DEFAULT 0,
+    Description nvarchar(500) NULL,
+    Desc2 nvarchar(500) NULL,
+    UserCode int NULL,
+    StatusDate int NULL,
+    StrStatusDate nvarchar(10) NULL,
+    lastStatus smallint NULL,
+    SerialNo nvarchar(50) NULL,
+    BankName nvarchar(100) NULL,
+    CheqStatus smallint NULL,
+    DetailCode2 int NULL,
+    cheqDate int NULL,
+    strCheqDate nvarchar(10) NULL,
+    Arz int NULL,
+    ArzUnitFee decimal(18,4) NULL,
+    CheqNo bigint NULL,
+    Account nvarchar(50) NULL,
+    MaliatPrice decimal(18,0) NULL,
+    RPPerson nvarchar(100) NULL,
+    Branch int NULL,
+    TempDocNo int NULL,
+    idAutoDoc int NULL,
+    BankDif bit NOT NULL DEFAULT 0,
+    BankDifDate int NULL,
+    BankDifDateStr nvarchar(10) NULL
+)
+GO
+CREATE TABLE RecPayItem (
+    idRow int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idRP int NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    ReceiveNo int NOT NULL,
+    DevID smallint NOT NULL,
+    RPCode smallint NOT NULL,
+    RPID int NOT NULL,
+    RowPrice decimal(18,0) NOT NULL DEFAULT 0,
+    RowTax decimal(18,0) NULL,
+    RowDesc nvarchar(500) NULL,
+    DetailCode1 int NULL,
+    BaseType smallint NULL,
+    BaseTypeNo smallint NULL,
+    BaseYear nvarchar(4) NULL,
+    BaseNo int NULL,
+    Creditdays int NULL,
+    BranchItem int NULL
+)
+GO
+CREATE TABLE R_RPStatus (
+    idStatus int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    idRP int NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    DevID smallint NOT NULL,
+    ReceiveNo int NOT NULL,
+    StatusCode smallint NOT NULL,
+    StatusDate int NULL,
+    StrStatusDate nvarchar(10) NULL,
+    DetailCode int NULL,
+    StatusSerial int NULL,
+    TempDocNo int NULL,
+    idAutoDoc int NULL
+)
+GO
+CREATE TABLE ChequeSerials (
+    CheqGrp int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    DevID smallint NOT NULL,
+    DetailCode2 int NOT NULL,
+    CheqNo bigint NOT NULL,
+    PCount int NOT NULL,
+    OpenDate int NULL,
+    CloseDate int NULL,
+    Active bit NOT NULL DEFAULT 1
+)
+GO
+CREATE VIEW R_vwRPTypeDsc
+AS
+SELECT T.RPID, T.RPCode, T.RPDsc, T.AstAccCode, A.AstAccDesc, T.RPGroup, G.RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
+FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode LEFT JOIN R_RpGroup G ON G.RPGroup = T.RPGroup
+GO
+CREATE VIEW RecPayV
+AS
+SELECT R.*, D.DevName, I.RPID, T.RPDsc, I.RowPrice, I.RowDesc, I.DetailCode1, DA.DetailAccDesc AS DetailDesc1
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID LEFT JOIN RecPayItem I ON I.idRP = R.idRP
+    LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_DetailAccIdent DA ON DA.DetailAccCode = I.DetailCode1
+GO
+-- Inserts the voucher of a device: @Fields/@Values are the caller's column list and values; the number is @ReceiveNo or the next free one of the year and device.
+CREATE PROCEDURE R_spInsertRecPay @DevID smallint, @FinancYear nvarchar(4), @Fields nvarchar(2000), @Values nvarchar(4000), @ReceiveNo int, @UserCode int, @GrpRecNo int
+AS
+IF @ReceiveNo = 0 OR EXISTS (SELECT 1 FROM RecPay WHERE FinancYear = @FinancYear AND DevID = @DevID AND ReceiveNo = @ReceiveNo)
+    SELECT @ReceiveNo = ISNULL(MAX(ReceiveNo), 0) + 1 FROM RecPay WHERE FinancYear = @FinancYear AND DevID = @DevID
+DECLARE @sql nvarchar(max)
+SET @sql = 'INSERT INTO RecPay (' + @Fields + ', ReceiveNo, GrpRecNo) VALUES (' + @Values + ', ' + CAST(@ReceiveNo AS nvarchar(20)) + ', ' + CAST(@GrpRecNo AS nvarchar(20)) + ')'
+EXEC (@sql)
+GO
+-- Removes a voucher, its rows and statuses, and the accounting lines made for it (the document header too once it has no lines left).
+CREATE PROCEDURE R_spDeleteRecPay @idRP int
+AS
+DECLARE @FinancYear nvarchar(4), @TempDocNo int, @idAutoDoc int
+SELECT @FinancYear = FinancYear, @TempDocNo = TempDocNo, @idAutoDoc = idAutoDoc FROM RecPay WHERE idRP = @idRP
+IF @idAutoDoc IS NOT NULL
+BEGIN
+    DELETE FROM A_AccDocItems WHERE idAutoDoc = @idAutoDoc
+    DELETE FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+    IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo)
+        DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+END
+DELETE FROM R_RPStatus WHERE idRP = @idRP
+DELETE FROM RecPayItem WHERE idRP = @idRP
+DELETE FROM RecPay WHERE idRP = @idRP
+GO
+-- The accounting voucher of a receipt/payment: the instrument's account against each row's source/use account (debit for a receipt,
+-- credit for a payment), on document @tempDocNo or, with -1, on the next temporary number of the year. RecPay keeps the document and its idAutoDoc.
+CREATE PROCEDURE R_spCreateAutoDocument @sysCode smallint, @UserCode int, @idRP int, @tempDocNo int
+AS
+DECLARE @FinancYear nvarchar(4), @DevID smallint, @RPCode smallint, @Date int, @StrDate nvarchar(10), @Price decimal(18,0), @Desc nvarchar(500), @Detail2 int,
+    @AstCode int, @OpCode int, @idAutoDoc int, @No int
+SELECT @FinancYear = R.FinancYear, @DevID = R.DevID, @RPCode = R.RPCode, @Date = R.ReceiveDate, @StrDate = R.StrReceiveDate, @Price = R.Price,
+    @Desc = D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(R.Description, ''), @Detail2 = R.DetailCode2, @AstCode = D.AstCode, @OpCode = D.DocOpCode
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID WHERE R.idRP = @idRP
+IF @FinancYear IS NULL RETURN
+IF @tempDocNo = -1 OR @tempDocNo IS NULL
+    SELECT @tempDocNo = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+IF NOT EXISTS (SELECT 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @tempDocNo)
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode, DocOpCode)
+    VALUES (@FinancYear, @tempDocNo, @Desc, @Date, @StrDate, 1, @sysCode, @UserCode, @OpCode)
+INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, @sysCode, @FinancYear, @tempDocNo)
+SET @idAutoDoc = SCOPE_IDENTITY()
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, @AstCode, NULLIF(@Detail2, 0), @Desc,
+    CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END
+FROM A_AstAccIdent A WHERE A.AstAccCode = @AstCode
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, T.AstAccCode, NULLIF(I.DetailCode1, 0), ISNULL(I.RowDesc, @Desc),
+    CASE WHEN @RPCode = 1 THEN 0 ELSE I.RowPrice END, CASE WHEN @RPCode = 1 THEN I.RowPrice ELSE 0 END
+FROM RecPayItem I INNER JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode
+WHERE I.idRP = @idRP
+UPDATE RecPay SET TempDocNo = @tempDocNo, idAutoDoc = @idAutoDoc WHERE idRP = @idRP
+GO
+-- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 401, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 403)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 404)
+GO
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 2, N'وصول شده', 0, 401)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 3, N'برگشتي', 0, 401)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 2, N'پاس شده', 0, 402)
+GO
