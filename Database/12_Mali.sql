@@ -111,12 +111,26 @@ AS
 SELECT A.AstAccCode, A.AstAccDesc, A.TotalAccCode, T.TotalAccDesc, A.AccCondition, A.AccCondition2, A.AccCondition3, A.AutoDocflag
 FROM A_AstAccIdent A LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
 GO
+-- Voucher lines as the voucher grids load them (by column name), with the account names and the accounts' detail conditions.
 CREATE VIEW A_vwAccDocuments
 AS
-SELECT D.FinancYear, D.TempDocNo, D.AlDocNo, D.TotalDocNo, D.DocDate, D.strDocDate, D.DocDesc, D.DocStatus, D.AutoFlag, D.SystemCode, D.UserCode, D.DocOpCode,
-    (SELECT SUM(I.DebtPrice) FROM A_AccDocItems I WHERE I.FinancYear = D.FinancYear AND I.TempDocNo = D.TempDocNo) AS DebtPrice,
-    (SELECT SUM(I.CredPrice) FROM A_AccDocItems I WHERE I.FinancYear = D.FinancYear AND I.TempDocNo = D.TempDocNo) AS CredPrice
-FROM A_AccDocuments D
+SELECT I.idRow, I.FinancYear, I.TempDocNo, D.AlDocNo, D.DocDate, D.strDocDate, D.DocDesc, I.AstAccCode, A.AstAccDesc, T.TotalAccDesc,
+    I.DetailAccCode, D1.DetailAccDesc, I.DetailAccCode2, D2.DetailAccDesc AS DetailAccDesc2, I.DetailAccCode3, D3.DetailAccDesc AS DetailAccDesc3,
+    I.ArticleDesc, I.DebtPrice, I.CredPrice, I.Amount, A.AccCondition, A.AccCondition2, A.AccCondition3
+FROM A_AccDocItems I INNER JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+    LEFT JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
+    LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = I.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = I.DetailAccCode2
+    LEFT JOIN A_DetailAccIdent D3 ON D3.DetailAccCode = I.DetailAccCode3
+GO
+-- The same for the current user's draft lines.
+CREATE VIEW A_vwpreAccDocItems
+AS
+SELECT I.idRow, I.preUserCode, I.PTempDocNo, I.DocDesc, I.DocDate, I.FinancYear, I.TempDocNo, I.AstAccCode, A.AstAccDesc, T.TotalAccDesc,
+    I.DetailAccCode, D1.DetailAccDesc, I.DetailAccCode2, D2.DetailAccDesc AS DetailAccDesc2, I.DetailAccCode3, D3.DetailAccDesc AS DetailAccDesc3,
+    I.ArticleDesc, I.DebtPrice, I.CredPrice, I.Amount, A.AccCondition, A.AccCondition2, A.AccCondition3
+FROM A_preAccDocItems I LEFT JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
+    LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = I.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = I.DetailAccCode2
+    LEFT JOIN A_DetailAccIdent D3 ON D3.DetailAccCode = I.DetailAccCode3
 GO
 -- Voucher lines with their document and general account, as the balances and ledgers read them.
 CREATE VIEW A_vwAccItems
