@@ -40,7 +40,7 @@ Class frmBCircular
         providerQuery = SelectX(" SELECT GID,GName FROM dbo.GoodGroup WHERE Capacity IS NOT NULL ")
         fillProviders(providerQuery)
 
-        SetFormToCenter(frmMain, Me, 0, 0)
+        SetFormToCenter(Application.OpenForms("frmMain"), Me, 0, 0)
         Me.Width = Me.MdiParent.ClientSize.Width
         Dsc_Srch.fvpDesc = ""
         Dsc_Srch.fvpCond = ""

@@ -81,7 +81,7 @@ Friend Class frmBCircularWithCredit
     providerQuery = SelectX(" SELECT GID,GName FROM dbo.GoodGroup WHERE Capacity IS NOT NULL ", Nothing, "", True, 0, 200, False, False, 3600)
     fillProviders(providerQuery)
     With My.Forms
-      Call mduRS.SetFormToCenter(.frmMain, Me, 0, 0)
+      Call mduRS.SetFormToCenter(Application.OpenForms("frmMain"), Me, 0, 0)
     End With
 
     Me.Width = Me.MdiParent.ClientSize.Width
@@ -143,7 +143,7 @@ Friend Class frmBCircularWithCredit
     mskTodate.Text = Tdate
 
     With My.Forms
-      Call mduRS.SetFormToCenter(.frmMain, Me, 0, 0)
+      Call mduRS.SetFormToCenter(Application.OpenForms("frmMain"), Me, 0, 0)
     End With
 
 

@@ -577,7 +577,7 @@ ErrHand:
         UserAcR = UserAccess.AccessRight(0, 0, JMPUB.Pub1.enmAccess.ActCircular)
         Dsc_Srch.fvpCond = ""
         Dsc_Srch.fvpDesc = ""
-        JMPUB.mduRS.SetFormToCenter(frmMain, Me)
+        JMPUB.mduRS.SetFormToCenter(Application.OpenForms("frmMain"), Me)
     End Sub
 
     Private Sub txtAId_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAId.KeyUp

@@ -1,4 +1,4 @@
-Imports TALRANEX.Tools
+Imports JMPUB.Tools
 
 ''' <summary>
 ''' Edits one GoodRDType row at a time, keyed by RDType (1 for the first optRDType radio, 2 for the
@@ -27,7 +27,7 @@ Friend Class frmSetGoodRDType
 
         ' RDType_ goes through SqlNumber, so a non-numeric value becomes Null and the query
         ' matches no row.
-        RS_Find = TALRANEX.SQLLib.SelectX("select * from GoodRDType where RDType= " & SqlNumber(RDType_) &
+        RS_Find = JMPUB.SQLLib.SelectX("select * from GoodRDType where RDType= " & SqlNumber(RDType_) &
                                        " and RecDlvType= " & IIf(RecDlvType_ = "", -1, SqlNumber(RecDlvType_)))
 
         If RS_Find.Rows.Count > 0 Then
@@ -326,15 +326,15 @@ Friend Class frmSetGoodRDType
 
         ' The existence check and the delete use the same key: the code plus the RDType from the
         ' radio.
-        RS_Find = TALRANEX.SQLLib.SelectX("select * from GoodRDType where RecDlvType =  " & SqlNumber(txtRecDlvType.Text) & " and RDType = " &
+        RS_Find = JMPUB.SQLLib.SelectX("select * from GoodRDType where RecDlvType =  " & SqlNumber(txtRecDlvType.Text) & " and RDType = " &
                                      IIf(optRDType(0).Checked, 1, 2))
 
         If RS_Find.Rows.Count > 0 Then
             i = 1
-            TrnDlvRecType = TALRANEX.Pub1.MyCn.BeginTransaction()
+            TrnDlvRecType = JMPUB.Pub1.MyCn.BeginTransaction()
             BeginTrn = True
 
-            RecAffected = TALRANEX.SQLLib.ExecuteX("delete from GoodRDType Where RecDlvType = " & SqlNumber(txtRecDlvType.Text) &
+            RecAffected = JMPUB.SQLLib.ExecuteX("delete from GoodRDType Where RecDlvType = " & SqlNumber(txtRecDlvType.Text) &
                                " and RDType = " & IIf(optRDType(0).Checked, 1, 2), , , , , i + 1, TrnDlvRecType)
 
 
@@ -353,7 +353,7 @@ Friend Class frmSetGoodRDType
         cmdSaveRD.Enabled = True
         cmdSimilarRD.Enabled = False
         StrMsg = "حذف شد"
-        TALRANEX.Message.Msg(StrMsg)
+        JMPUB.Message.Msg(StrMsg)
         Exit Sub
 
 ' This is reached only through the GoTo on a negative affected count. The transaction is rolled
@@ -394,7 +394,7 @@ ErrHand:
         ' class, so the focused box is visible.
         If txtRecDlvType.Text = "" Then
             StrMsg = "لطفا کد را وارد کنيد"
-            TALRANEX.Message.Msg(StrMsg)
+            JMPUB.Message.Msg(StrMsg)
             txtRecDlvType.Focus()
             stbRDType.SelectedIndex = 2
             Exit Sub
@@ -402,7 +402,7 @@ ErrHand:
 
         If txtRecDlvTypeDesc.Text = "" Then
             StrMsg = "لطفا شرح نوع را وارد کنيد"
-            TALRANEX.Message.Msg(StrMsg)
+            JMPUB.Message.Msg(StrMsg)
             txtRecDlvTypeDesc.Focus()
             stbRDType.SelectedIndex = 2
             Exit Sub
@@ -411,7 +411,7 @@ ErrHand:
 
         If txtRDClassCode.Text = "" Then
             StrMsg = "لطفا کلاس زسيد تحويل را وارد کنيد"
-            TALRANEX.Message.Msg(StrMsg)
+            JMPUB.Message.Msg(StrMsg)
             txtRDClassCode.Focus()
             stbRDType.SelectedIndex = 2
             Exit Sub
@@ -517,10 +517,10 @@ ErrHand:
 
         ' The transaction is opened only after the statement is built, so the validation exits
         ' above never leave one open.
-        TrnDlvRecType = TALRANEX.Pub1.MyCn.BeginTransaction()
+        TrnDlvRecType = JMPUB.Pub1.MyCn.BeginTransaction()
         BeginTrn = True
 
-        RecAffected = TALRANEX.SQLLib.ExecuteX(str, , , , , i + 1, TrnDlvRecType)
+        RecAffected = JMPUB.SQLLib.ExecuteX(str, , , , , i + 1, TrnDlvRecType)
 
         ' A negative count from ExecuteX is taken as failure, and the transaction is rolled back.
         If RecAffected < 0 Then
@@ -532,7 +532,7 @@ ErrHand:
         cmdSimilarRD.Enabled = True
         BeginTrn = False
         StrMsg = "ثبت شد"
-        TALRANEX.Message.Msg(StrMsg)
+        JMPUB.Message.Msg(StrMsg)
 
         Exit Sub
 ErrHand:
@@ -552,7 +552,7 @@ ErrHand:
         ' highest code of 41 gives 42. All other fields stay as they are, so Save inserts a copy
         ' under the new code.
         str = "select max(RecDlvType)+1 as MaxRecDlvType from GoodRdType"
-        RsMax = TALRANEX.SQLLib.SelectX(str)
+        RsMax = JMPUB.SQLLib.SelectX(str)
         txtRecDlvType.Text = RsMax.Rows(0).Item("MaxRecDlvType")
         ModeInsert = True
     End Sub
@@ -563,13 +563,13 @@ ErrHand:
     ''' </summary>
     Private Sub frmSetGoodRDType_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
-        Call TALRANEX.Tools.CFP(Me)
+        Call JMPUB.Tools.CFP(Me)
         stbRDType.SelectedIndex = 2
 
-        RS_RDClassCode = TALRANEX.SQLLib.SelectX("select ClassCode as TypeCode ,ltrim(rtrim(ClassName)) as Typename from i_rdtypeclass order by Typename")
+        RS_RDClassCode = JMPUB.SQLLib.SelectX("select ClassCode as TypeCode ,ltrim(rtrim(ClassName)) as Typename from i_rdtypeclass order by Typename")
         cmbRDClassCode.DataSource = RS_RDClassCode
 
-        RS_DrInvCode = TALRANEX.SQLLib.SelectX("select invCode as Typecode" & _
+        RS_DrInvCode = JMPUB.SQLLib.SelectX("select invCode as Typecode" & _
                                              " ,ltrim(rtrim(invname)) as TypeDesc from inventory order by TypeDesc ")
         cmbDrInvCode.DataSource = RS_DrInvCode
     End Sub
@@ -592,7 +592,7 @@ ErrHand:
                     strsql = strsql + " From GoodRDType WHERE   RDType = 2"
                     strsql = strsql + " ORDER BY LTRIM(RTRIM(RecDlvTypeDsc))"
 
-                    RS_BaseTypeNo = TALRANEX.SQLLib.SelectX(strsql)
+                    RS_BaseTypeNo = JMPUB.SQLLib.SelectX(strsql)
                     cmbBaseTypeNoRD.DataSource = RS_BaseTypeNo
                 Case 1 'تحويل
                     cmbBaseTypeNoRD.Text = ""
@@ -600,14 +600,14 @@ ErrHand:
                     strsql = strsql + " From GoodRDType WHERE  RDType = 1"
                     strsql = strsql + " ORDER BY LTRIM(RTRIM(RecDlvTypeDsc))"
 
-                    RS_BaseTypeNo = TALRANEX.SQLLib.SelectX(strsql)
+                    RS_BaseTypeNo = JMPUB.SQLLib.SelectX(strsql)
                     cmbBaseTypeNoRD.DataSource = RS_BaseTypeNo
                 Case 2  'مبنا
                     cmbBaseTypeNoRD.Text = ""
                     strsql = "SELECT TypeNo as TypeCode ,ltrim(rtrim(TypeDsc)) as typeDesc "
                     strsql = strsql & " From basetype  ORDER BY typeDesc"
 
-                    RS_BaseTypeNo = TALRANEX.SQLLib.SelectX(strsql)
+                    RS_BaseTypeNo = JMPUB.SQLLib.SelectX(strsql)
                     cmbBaseTypeNoRD.DataSource = RS_BaseTypeNo
             End Select
 
@@ -947,7 +947,7 @@ ErrHand:
         str = str & " And  I.invcode = " & IIf(txtDrInvCode.Text = "", -1, SqlNumber(txtDrInvCode.Text))
         str = str & " order by TypeDesc "
 
-        RS_DlvRecType = TALRANEX.SQLLib.SelectX(str)
+        RS_DlvRecType = JMPUB.SQLLib.SelectX(str)
         cmbDlvRecType.DataSource = RS_DlvRecType
 
     End Sub

@@ -12,6 +12,7 @@ Friend Class frmUsersTypeInvAllow
     Const clInvName As Short = 5
     Const clSysCode As Short = 6
 	Private changed As Boolean
+    Private CondStr As String = ""
     Public Sub backCall(ByVal query As String)
         Call JMPUB.Tools.ReportFGOLE(" ( " & query & " ) document Order By UserTypeCode", vsfGoodList)
     End Sub
