@@ -18,7 +18,7 @@ Public Class MainFrmnew
         ' End stops the process at once, so FormClosing does not run and SQLLib.CloseX is not
         ' called on this path.
         If MessageBox.Show("آیا میخواهید خارج شوید!", "توجه", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
-            End
+            Environment.Exit(0)
 
         End If
     End Sub

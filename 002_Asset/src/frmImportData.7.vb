@@ -6,7 +6,7 @@ Partial Public Class frmImportData
 
     Private Sub cmbZclb_EditValueChanged(sender As System.Object, e As System.EventArgs) Handles cmbZclb.EditValueChanged
 
-        Dim dsReturn As New Asset.dsBase
+        Dim dsReturn As DataSet
         dsReturn = oper.GetDataSetBaseZclb(Me.cmbZclb.Text)
 
         If dsReturn.Tables(0).Rows.Count > 0 Then
