@@ -164,8 +164,13 @@ Namespace Asset.BaseClass
         Private Shared ReadOnly ZcCols() As String = {"bh", "mc", "xh", "zclb", "gbbh", "xxpz", "sccj", "sccjDesc", "ccrq", "zjfs", "sybm", "syqk", "cfdd", "bgry", "rzrq", "sl", "dw", "dj", "zcyz", "ljzj", "zcjz", "jczl", "zjff", "nx", "djrq", "djr",
             "DetailCode", "tempdocno", "docyear", "rdno", "invname", "tempdocnouse", "docyearuse", "rdnouse", "yearrdnouse", "idAutoDocBuy", "idAutoDocUse", "Tax", "memo"}
 
+        ' Dates are kept as day numbers; the screens give them as text.
+        Private Function Dn(ByVal D As String) As Integer
+            Return If(InStr(D, "/") > 0, DateConvert.DtoN(D), CInt(Val(D)))
+        End Function
+
         Private Function ZcValues(ByVal Z As cZcMain) As Object()
-            Return New Object() {Z.BH, Z.MC, Z.XH, Z.Zclb, Z.Gjbh, Z.Xxpz, Z.Sccj, Z.SccjDesc, Z.Ccrq, Z.Zjfs, Z.Sybm, Z.Syqk, Z.Cfdd, Z.Bgry, Z.Rzrq, Z.SL, Z.DW, Z.DJ, Z.YZ, Z.Ljzj, Z.JZ, Z.Jczl, Z.Zjff, Z.Nx, Z.Login, Z.Loginer,
+            Return New Object() {Z.BH, Z.MC, Z.XH, Z.Zclb, Z.Gjbh, Z.Xxpz, Z.Sccj, Z.SccjDesc, Dn(Z.Ccrq), Z.Zjfs, Z.Sybm, Z.Syqk, Z.Cfdd, Z.Bgry, Dn(Z.Rzrq), Z.SL, Z.DW, Z.DJ, Z.YZ, Z.Ljzj, Z.JZ, Z.Jczl, Z.Zjff, Z.Nx, Dn(Z.Login), Z.Loginer,
                 Z.DetailCode, Z.tempdocno, Z.docyear, Z.rdno, Z.invname, Z.tempdocnouse, Z.docyearuse, Z.rdnoUse, Z.yearrdnoUse, Z.idAutoDocBuy, Z.idAutoDocUse, Z.Tax, Z.Memo}
         End Function
 
@@ -196,7 +201,7 @@ Namespace Asset.BaseClass
         Public Function ClearZcMainWithTrans(ByVal Z As cZcMain, ByVal Trans As SqlTransaction) As Integer
             Return Exec("INSERT INTO As_zcClear (bh, mc, xh, zclb, gbbh, xxpz, sybm, syqk, cfdd, bgry, sl, dw, dj, zcyz, ljzj, zcjz, qlfs, qlrq, qlr, invname, memo, tempdocno, docyear, idAutoDocBuy, djr, djrq)" &
                         " SELECT bh, mc, xh, zclb, gbbh, xxpz, sybm, syqk, cfdd, bgry, sl, dw, dj, zcyz, ljzj, zcjz, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10 FROM As_zcMain WHERE bh = @p0",
-                        Trans, Z.BH, Z.Qlfs, Z.Qlrq, Z.Qlr, Z.invname, Z.Memo, Z.tempdocno, Z.docyear, Z.idAutoDocBuy, Pub1.MyUserName, Pub1.curDateN)
+                        Trans, Z.BH, Z.Qlfs, Dn(Z.Qlrq), Z.Qlr, Z.invname, Z.Memo, Z.tempdocno, Z.docyear, Z.idAutoDocBuy, Pub1.MyUserName, Pub1.curDateN)
         End Function
 
         Public Function DeleteZcMainWithTrans(ByVal BH As String, ByVal Trans As SqlTransaction) As Integer
@@ -224,11 +229,14 @@ Namespace Asset.BaseClass
             Return T.Rows(0)(0).ToString
         End Function
 
-        ' The documents are made by As_spAssetDoc; False when it reports an error.
+        ' The documents are made by As_spAssetDoc (Mode 0 post, 1 reverse, 2 delete); IdAutoDoc returns the document. False when it reports an error.
         Private Function Doc(ByVal Trans As SqlTransaction, ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal DetailCode As Object,
-                             ByVal Amount As Double, ByVal Tax As Double, ByVal Mode As Integer, ByVal IdAutoDoc As Long, Optional ByVal zclb As Object = Nothing, Optional ByVal sybm As Object = Nothing) As Boolean
+                             ByVal Amount As Double, ByVal Tax As Double, ByVal Mode As Integer, ByRef IdAutoDoc As Long, Optional ByVal zclb As Object = Nothing, Optional ByVal sybm As Object = Nothing) As Boolean
             Try
-                Cmd("EXEC As_spAssetDoc @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10", Trans, BH, CInt(DocType), DocDate, Val(Tools.NullCheck(DetailCode, "0")), Amount, Tax, Mode, IdAutoDoc, zclb, sybm, Pub1.MyUserCode).ExecuteNonQuery()
+                Dim C As SqlCommand = Cmd("EXEC As_spAssetDoc @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @Id OUTPUT", Trans, BH, CInt(DocType), DocDate, Val(Tools.NullCheck(DetailCode, "0")), Amount, Tax, Mode, zclb, sybm, Pub1.MyUserCode, Pub1.objYear.Financyear)
+                C.Parameters.AddWithValue("@Id", IdAutoDoc).Direction = ParameterDirection.InputOutput
+                C.ExecuteNonQuery()
+                IdAutoDoc = Val(Tools.NullCheck(C.Parameters("@Id").Value, 0))
                 Return True
             Catch ex As SqlException
                 SQLLib.PushErr(ex.Message)
@@ -237,22 +245,22 @@ Namespace Asset.BaseClass
         End Function
 
         Public Function AssetDocGen(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal Trans As SqlTransaction, ByVal DocDate As Integer, ByVal zclb As Object, ByVal sybm As Object) As Boolean
-            Return Doc(Trans, BH, DocType, DocDate, 0, 0, 0, 0, 0, zclb, sybm)
+            Return Doc(Trans, BH, DocType, DocDate, 0, 0, 0, 0, 0L, zclb, sybm)
         End Function
         Public Function AssetDocClearGen(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal DetailCode As String, ByVal Amount As Double, ByVal Trans As SqlTransaction) As Boolean
-            Return Doc(Trans, BH, DocType, DocDate, DetailCode, Amount, 0, 0, 0)
+            Return Doc(Trans, BH, DocType, DocDate, DetailCode, Amount, 0, 0, 0L)
         End Function
-        Public Function AssetDocClearGenRet(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal DetailCode As String, ByVal Amount As Double, ByVal Trans As SqlTransaction, ByVal IdAutoDoc As Long) As Boolean
+        Public Function AssetDocClearGenRet(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal DetailCode As String, ByVal Amount As Double, ByVal Trans As SqlTransaction, ByRef IdAutoDoc As Long) As Boolean
             Return Doc(Trans, BH, DocType, DocDate, DetailCode, Amount, 0, 1, IdAutoDoc)
         End Function
-        Public Function AssetDocClearGenDel(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal DetailCode As String, ByVal Amount As Double, ByVal Trans As SqlTransaction, ByVal IdAutoDoc As Long) As Boolean
+        Public Function AssetDocClearGenDel(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal DetailCode As String, ByVal Amount As Double, ByVal Trans As SqlTransaction, ByRef IdAutoDoc As Long) As Boolean
             Return Doc(Trans, BH, DocType, DocDate, DetailCode, Amount, 0, 2, IdAutoDoc)
         End Function
         Public Function AssetDocTamirGen(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal Amount As Object, ByVal Tax As Object, ByVal DetailCode As Object, ByVal Trans As SqlTransaction) As Boolean
-            Return Doc(Trans, BH, DocType, DocDate, DetailCode, Val(Amount), Val(Tax), 0, 0)
+            Return Doc(Trans, BH, DocType, DocDate, DetailCode, Val(Amount), Val(Tax), 0, 0L)
         End Function
         Public Function AssetDocTamirGenRet(ByVal BH As String, ByVal DocType As EnmAssetDocType, ByVal DocDate As Integer, ByVal Amount As Double, ByVal Tax As Double, ByVal DetailCode As Object, ByVal Trans As SqlTransaction) As Boolean
-            Return Doc(Trans, BH, DocType, DocDate, DetailCode, Amount, Tax, 1, 0)
+            Return Doc(Trans, BH, DocType, DocDate, DetailCode, Amount, Tax, 1, 0L)
         End Function
     End Class
 End Namespace

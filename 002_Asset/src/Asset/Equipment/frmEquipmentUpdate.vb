@@ -49,6 +49,7 @@ Namespace Asset.Equipment
             Row = dt.Rows(0)
             For Each K As String In Box.Keys
                 If dt.Columns.Contains(K) Then Box(K).Text = Tools.NullCheck(Row(K), "").ToString
+                If (K = "ccrq" Or K = "rzrq") And Val(Box(K).Text) > 0 Then Box(K).Text = DateConvert.NtoD(Val(Box(K).Text))
             Next
         End Sub
 

@@ -1,0 +1,197 @@
+-- 002_Asset: the fixed-asset register, its lookup lists, depreciation, disposals, repairs and their accounting documents.
+CREATE TABLE As_zcMain (
+    bh nvarchar(50) NOT NULL PRIMARY KEY,
+    mc nvarchar(200) NULL, xh nvarchar(100) NULL, zclb nvarchar(100) NULL, category nvarchar(100) NULL, gbbh nvarchar(30) NULL, xxpz nvarchar(200) NULL,
+    sccj nvarchar(30) NULL, sccjDesc nvarchar(200) NULL, ccrq int NULL, zjfs nvarchar(100) NULL, sybm nvarchar(100) NULL, syqk nvarchar(100) NULL,
+    cfdd nvarchar(100) NULL, bgry nvarchar(100) NULL, rzrq int NULL, sl float NOT NULL DEFAULT 0, dw nvarchar(30) NULL, dj float NOT NULL DEFAULT 0,
+    zcyz float NOT NULL DEFAULT 0, ljzj float NOT NULL DEFAULT 0, zcjz float NOT NULL DEFAULT 0, jczl float NULL, zjff nvarchar(100) NULL, nx int NULL,
+    djrq int NULL, djr nvarchar(100) NULL, DetailCode int NULL, DetailCodeDesc nvarchar(200) NULL,
+    tempdocno int NULL, docyear int NULL, rdno int NULL, rdtype int NULL, invname nvarchar(200) NULL,
+    tempdocnouse int NULL, docyearuse int NULL, rdnouse int NULL, yearrdnouse int NULL, idAutoDocBuy bigint NULL, idAutoDocUse bigint NULL,
+    Tax int NULL, memo nvarchar(500) NULL, valdispose float NULL
+)
+GO
+-- A disposed asset as it stood (sale price in valdispose); a return puts it back.
+SELECT * INTO As_AssetSaleLog FROM As_zcMain WHERE 1 = 0
+GO
+ALTER TABLE As_AssetSaleLog ADD qlfs nvarchar(100) NULL
+GO
+CREATE TABLE As_zcClear (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    bh nvarchar(50) NOT NULL, mc nvarchar(200) NULL, xh nvarchar(100) NULL, zclb nvarchar(100) NULL, gbbh nvarchar(30) NULL, xxpz nvarchar(200) NULL,
+    sybm nvarchar(100) NULL, syqk nvarchar(100) NULL, cfdd nvarchar(100) NULL, bgry nvarchar(100) NULL, sl float NULL, dw nvarchar(30) NULL, dj float NULL,
+    zcyz float NULL, ljzj float NULL, zcjz float NULL, qlfs nvarchar(100) NULL, qlrq int NULL, qlr nvarchar(100) NULL, invname nvarchar(200) NULL,
+    memo nvarchar(500) NULL, tempdocno int NULL, docyear int NULL, idAutoDocBuy bigint NULL, djr nvarchar(100) NULL, djrq int NULL,
+    tempdocnoclear int NULL, docyearclear nvarchar(4) NULL, idAutoDocclear bigint NULL
+)
+GO
+CREATE TABLE As_zcCalc (
+    IDCalc int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    bh nvarchar(50) NOT NULL, cdate int NOT NULL, zcjz float NULL, ljzj float NULL,
+    TempdocnoCalc int NULL, DocyearCalc int NULL, idAutoDocCalc bigint NULL, status nvarchar(50) NULL
+)
+GO
+CREATE TABLE AS_RepairLog (
+    id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    bh nvarchar(50) NOT NULL, zcjz float NULL, Price float NOT NULL DEFAULT 0, Tax float NOT NULL DEFAULT 0, detailcode int NULL, detailname nvarchar(200) NULL,
+    ActionDate int NULL, savedate datetime NOT NULL DEFAULT GETDATE(), DocNo int NULL, DocYear nvarchar(4) NULL, IDAutoDoc bigint NULL
+)
+GO
+-- Asset classes: a tree by firstID; their accounts (asset, accumulated and cost of depreciation, transfer, sale, scrap) and depreciation.
+CREATE TABLE As_BaseZclb (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    secondID int NULL, zclb nvarchar(100) NOT NULL, firstID int NOT NULL DEFAULT 0,
+    asset int NULL, disposetotal int NULL, disposecost int NULL, modAst int NULL, saleAst int NULL, clrAst int NULL,
+    zjff nvarchar(100) NULL, nx int NULL, jczl float NULL, category nvarchar(100) NULL
+)
+GO
+CREATE TABLE As_BaseZjfs (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, zjfs nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseSybm (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, sybm nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseSyqk (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, syqk nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseCfdd (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, cfdd nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseBgry (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, bgry nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseJldw (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, jldw nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseQlfs (ID int IDENTITY(1,1) NOT NULL PRIMARY KEY, qlfs nvarchar(100) NOT NULL)
+GO
+CREATE TABLE As_BaseDefaultNO (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    firstNO nvarchar(20) NOT NULL, CaptionStatusUse nvarchar(50) NULL, CaptionStatusUnUse nvarchar(50) NULL, Percentunuse int NOT NULL DEFAULT 0, Percentdispose int NOT NULL DEFAULT 0
+)
+GO
+-- The asset grid's columns in order.
+CREATE TABLE As_DataGridViewList (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    sortno int NOT NULL, filedName nvarchar(50) NOT NULL, title nvarchar(100) NOT NULL, width int NOT NULL DEFAULT 80, visible bit NOT NULL DEFAULT 1
+)
+GO
+CREATE TABLE As_Unit (
+    ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    UnitName nvarchar(200) NULL, Manager nvarchar(100) NULL, Address nvarchar(500) NULL, Phone nvarchar(50) NULL
+)
+GO
+CREATE TABLE A_Arz (
+    ACode int NOT NULL PRIMARY KEY, AName nvarchar(100) NULL, APrice float NULL, LatinAName nvarchar(100) NULL, changeDate nvarchar(10) NULL,
+    BaseFlag bit NOT NULL DEFAULT 0, BaseRate float NULL
+)
+GO
+IF COL_LENGTH('GoodCategory', 'CatclassCode') IS NULL ALTER TABLE GoodCategory ADD CatclassCode smallint NULL
+GO
+INSERT INTO As_BaseDefaultNO (firstNO, CaptionStatusUse, CaptionStatusUnUse, Percentunuse, Percentdispose) VALUES ('1', N'در حال استفاده', N'بلا استفاده', 0, 0)
+GO
+INSERT INTO As_BaseQlfs (qlfs) VALUES (N'فروش')
+INSERT INTO As_BaseQlfs (qlfs) VALUES (N'اسقاط')
+GO
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (1, 'bh', N'شماره پلاک', 80, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (2, 'mc', N'نام دارایی', 160, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (3, 'gbbh', N'کد کالا', 80, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (4, 'xh', N'مدل', 80, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (5, 'zclb', N'طبقه', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (6, 'sybm', N'مرکز هزینه', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (7, 'cfdd', N'محل استقرار', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (8, 'bgry', N'تحویل گیرنده', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (9, 'sl', N'تعداد', 60, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (10, 'dw', N'واحد', 60, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (11, 'zcyz', N'بهای تمام شده', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (12, 'ljzj', N'استهلاک انباشته', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (13, 'zcjz', N'ارزش دفتری', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (14, 'zjff', N'روش استهلاک', 100, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (15, 'nx', N'عمر مفید', 60, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (16, 'jczl', N'نرخ', 60, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (17, 'sccjDesc', N'تامین کننده', 120, 1)
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (18, 'memo', N'توضیحات', 150, 0)
+GO
+-- The asset system's automatic accounting documents (system 15), as the asset screens post them.
+-- @Mode 0 posts, 1 posts the reverse (a return), 2 deletes the disposal document of @bh and puts the asset back.
+-- @DocType 3 repair or addition, 4 sale, 5 scrap, 8/9 return of a sale/scrap, 11 depreciation of the class @zclb and cost centre @sybm.
+-- Accounts come from the asset's class in As_BaseZclb. @IdAutoDoc returns the document.
+CREATE PROCEDURE As_spAssetDoc
+    @bh nvarchar(50), @DocType int, @DocDate int, @DetailCode int, @Amount float, @Tax float, @Mode int,
+    @zclb nvarchar(100), @sybm nvarchar(100), @UserCode int, @FinancYear nvarchar(4), @IdAutoDoc bigint OUTPUT
+AS
+BEGIN
+    DECLARE @Temp int, @Asset int, @DepTotal int, @DepCost int, @ModAst int, @SaleAst int, @ClrAst int, @Cost float, @Acc float, @Rest float, @Desc nvarchar(500), @S float
+    DECLARE @Items TABLE (AstAccCode int, DetailAccCode int, Debt float, Cred float)
+    IF @Mode = 2
+    BEGIN
+        SELECT TOP 1 @IdAutoDoc = idAutoDocclear FROM As_zcClear WHERE bh = @bh ORDER BY ID DESC
+        SELECT @FinancYear = FinancYear, @Temp = TempDocNo FROM A_AccAutoDocId WHERE idAutoDoc = @IdAutoDoc
+        DELETE FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+        DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+        DELETE FROM A_AccAutoDocId WHERE idAutoDoc = @IdAutoDoc
+    END
+    IF @Mode >= 1 AND @DocType IN (8, 9)
+    BEGIN
+        IF NOT EXISTS (SELECT * FROM As_zcMain WHERE bh = @bh)
+            INSERT INTO As_zcMain SELECT bh, mc, xh, zclb, category, gbbh, xxpz, sccj, sccjDesc, ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx,
+                djrq, djr, DetailCode, DetailCodeDesc, tempdocno, docyear, rdno, rdtype, invname, tempdocnouse, docyearuse, rdnouse, yearrdnouse, idAutoDocBuy, idAutoDocUse, Tax, memo, NULL
+            FROM As_AssetSaleLog WHERE bh = @bh
+        SELECT @Cost = zcyz, @Acc = ljzj, @Amount = ISNULL(valdispose, 0), @zclb = zclb, @DetailCode = ISNULL(@DetailCode, DetailCode) FROM As_AssetSaleLog WHERE bh = @bh
+        DELETE FROM As_AssetSaleLog WHERE bh = @bh
+        DELETE FROM As_zcClear WHERE bh = @bh
+        IF @Mode = 2 RETURN
+    END
+    SET @zclb = COALESCE(@zclb, (SELECT zclb FROM As_zcMain WHERE bh = @bh))
+    SELECT @Asset = asset, @DepTotal = disposetotal, @DepCost = disposecost, @ModAst = modAst, @SaleAst = saleAst, @ClrAst = clrAst FROM As_BaseZclb WHERE zclb = @zclb
+    SET @S = CASE WHEN @Mode = 1 THEN -1 ELSE 1 END
+    IF @DocType = 11
+    BEGIN
+        SELECT @Acc = SUM(ac.ljzj) FROM As_zcCalc ac JOIN As_zcMain am ON am.bh = ac.bh WHERE ac.idAutoDocCalc = -1 AND am.zclb = @zclb AND am.sybm = @sybm
+        INSERT INTO @Items VALUES (@DepCost, NULL, @Acc, 0)
+        INSERT INTO @Items VALUES (@DepTotal, NULL, 0, @Acc)
+        SET @Desc = N'استهلاک ' + @zclb + N' - ' + ISNULL(@sybm, '')
+    END
+    IF @DocType = 3
+    BEGIN
+        INSERT INTO @Items VALUES (@Asset, NULL, @S * @Amount, 0)
+        INSERT INTO @Items VALUES (@ModAst, @DetailCode, 0, @S * @Amount)
+        SET @Desc = N'الحاق یا تعمیرات پلاک ' + @bh
+    END
+    IF @DocType IN (4, 5)
+    BEGIN
+        INSERT INTO As_AssetSaleLog SELECT *, (SELECT TOP 1 qlfs FROM As_zcClear WHERE bh = @bh ORDER BY ID DESC) FROM As_zcMain WHERE bh = @bh
+        UPDATE As_AssetSaleLog SET valdispose = @Amount WHERE bh = @bh
+        SELECT @Cost = zcyz, @Acc = ljzj FROM As_zcMain WHERE bh = @bh
+    END
+    IF @DocType IN (4, 5, 8, 9)
+    BEGIN
+        SET @Rest = @Cost - @Acc - @Amount
+        SET @S = CASE WHEN @DocType IN (8, 9) THEN -1 ELSE 1 END
+        INSERT INTO @Items VALUES (@DepTotal, NULL, @S * @Acc, 0)
+        IF @Amount <> 0 INSERT INTO @Items VALUES (@SaleAst, @DetailCode, @S * @Amount, 0)
+        INSERT INTO @Items VALUES (@Asset, NULL, 0, @S * @Cost)
+        IF @Rest <> 0 INSERT INTO @Items VALUES (@ClrAst, NULL, @S * @Rest, 0)
+        SET @Desc = CASE WHEN @DocType IN (4, 8) THEN N'فروش' ELSE N'اسقاط' END + CASE WHEN @DocType IN (8, 9) THEN N' - برگشت' ELSE '' END + N' پلاک ' + @bh
+    END
+    -- Negative amounts move to the other side.
+    UPDATE @Items SET Debt = CASE WHEN Debt < 0 THEN 0 ELSE Debt END + CASE WHEN Cred < 0 THEN -Cred ELSE 0 END,
+        Cred = CASE WHEN Cred < 0 THEN 0 ELSE Cred END + CASE WHEN Debt < 0 THEN -Debt ELSE 0 END
+    IF EXISTS (SELECT * FROM @Items WHERE AstAccCode IS NULL AND (Debt <> 0 OR Cred <> 0))
+    BEGIN
+        RAISERROR (N'حسابهای طبقه دارایی تعریف نشده است', 16, 1)
+        RETURN
+    END
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode) VALUES (@FinancYear, @Temp, @Desc, @DocDate, dbo.NtoD(@DocDate), 1, 15, @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@DocDate, @UserCode, 15, @FinancYear, @Temp)
+    SET @IdAutoDoc = SCOPE_IDENTITY()
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @IdAutoDoc, AstAccCode, NULLIF(DetailAccCode, 0), @Desc, ROUND(Debt, 0), ROUND(Cred, 0) FROM @Items WHERE Debt <> 0 OR Cred <> 0
+    IF @DocType = 11
+        UPDATE As_zcCalc SET TempdocnoCalc = @Temp, DocyearCalc = CAST(@FinancYear AS int), idAutoDocCalc = @IdAutoDoc
+        WHERE idAutoDocCalc = -1 AND bh IN (SELECT bh FROM As_zcMain WHERE zclb = @zclb AND sybm = @sybm)
+    IF @DocType = 3
+    BEGIN
+        INSERT INTO AS_RepairLog (bh, zcjz, Price, Tax, detailcode, detailname, ActionDate, DocNo, DocYear, IDAutoDoc)
+        SELECT bh, zcjz, @S * @Amount, @S * @Tax, @DetailCode, (SELECT DetailAccDesc FROM A_DetailAccIdent WHERE DetailAccCode = @DetailCode), @DocDate, @Temp, @FinancYear, @IdAutoDoc FROM As_zcMain WHERE bh = @bh
+        UPDATE As_zcMain SET zcyz = zcyz + @S * @Amount, zcjz = zcjz + @S * @Amount WHERE bh = @bh
+    END
+    IF @DocType IN (4, 5)
+        UPDATE As_zcClear SET tempdocnoclear = @Temp, docyearclear = @FinancYear, idAutoDocclear = @IdAutoDoc WHERE ID = (SELECT MAX(ID) FROM As_zcClear WHERE bh = @bh)
+END
+GO

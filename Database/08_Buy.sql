@@ -1,0 +1,82 @@
+-- 008_Buy: reference lists, sales and purchase circulars (quantity award, rial award, credit days), price circulars and drafts.
+-- BaseType 1 currencies, 2 payment terms, 3 countries, 4 transport, 5 customs agents.
+CREATE TABLE G_Base (
+    BaseType smallint NOT NULL,
+    BaseCode int NOT NULL,
+    BaseDesc nvarchar(200) NULL,
+    PRIMARY KEY (BaseType, BaseCode)
+)
+GO
+IF OBJECT_ID('GoodGroup') IS NULL
+CREATE TABLE GoodGroup (
+    GID int NOT NULL PRIMARY KEY,
+    GName nvarchar(200) NOT NULL,
+    Capacity float NULL
+)
+GO
+IF OBJECT_ID('GoodPicture') IS NULL
+CREATE TABLE GoodPicture (
+    GoodCode nvarchar(30) NOT NULL PRIMARY KEY,
+    Pictures varbinary(max) NULL
+)
+GO
+CREATE VIEW GoodV
+AS
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard
+FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID
+GO
+-- The parts of a delimited list, one row each.
+CREATE FUNCTION fnSplitString (@List nvarchar(max), @Delimiter nvarchar(5))
+RETURNS @Parts TABLE (Part nvarchar(4000))
+AS
+BEGIN
+    DECLARE @i int
+    SET @i = CHARINDEX(@Delimiter, @List)
+    WHILE @i > 0
+    BEGIN
+        INSERT INTO @Parts (Part) VALUES (LTRIM(RTRIM(LEFT(@List, @i - 1))))
+        SET @List = SUBSTRING(@List, @i + LEN(@Delimiter), LEN(@List))
+        SET @i = CHARINDEX(@Delimiter, @List)
+    END
+    IF LTRIM(RTRIM(@List)) <> '' INSERT INTO @Parts (Part) VALUES (LTRIM(RTRIM(@List)))
+    RETURN
+END
+GO
+-- Sales circulars per branch class (InvClass); the credit-days pair GoodCreditH/GoodCredit is in 11_ZenriRia.sql.
+CREATE TABLE GoodAwardH (AId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NOT NULL, InvClass smallint NULL, Aref nvarchar(100) NULL)
+GO
+CREATE TABLE GoodAward (AId int NOT NULL, GoodCode nvarchar(30) NOT NULL, gcount float NULL, gaward float NULL, PRIMARY KEY (AId, GoodCode))
+GO
+CREATE TABLE GoodAwardRH (AId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NOT NULL, InvClass smallint NULL, Aref nvarchar(100) NULL)
+GO
+CREATE TABLE GoodAwardR (AId int NOT NULL, GoodCode nvarchar(30) NOT NULL, gcount float NULL, gaward float NULL, PRIMARY KEY (AId, GoodCode))
+GO
+-- Purchase circulars; the credit-days pair BGoodCreditH/BGoodCredit is in 11_ZenriRia.sql.
+CREATE TABLE BGoodAwardH (AId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NOT NULL, Aref nvarchar(100) NULL)
+GO
+CREATE TABLE BGoodAward (AId int NOT NULL, GoodCode nvarchar(30) NOT NULL, gcount float NULL, gaward float NULL, PRIMARY KEY (AId, GoodCode))
+GO
+CREATE TABLE BGoodAwardRH (AId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NOT NULL, Aref nvarchar(100) NULL)
+GO
+CREATE TABLE BGoodAwardR (AId int NOT NULL, GoodCode nvarchar(30) NOT NULL, gcount float NULL, gaward float NULL, PRIMARY KEY (AId, GoodCode))
+GO
+ALTER TABLE GoodCreditH ADD InDate int NULL, InvClass smallint NULL, Aref nvarchar(100) NULL
+GO
+ALTER TABLE BGoodCreditH ADD InDate int NULL, Aref nvarchar(100) NULL
+GO
+ALTER TABLE GoodCredit ADD gcount float NULL
+GO
+ALTER TABLE BGoodCredit ADD gcount float NULL
+GO
+-- Price circulars: purchase (Pf), sale (Ps) and consumer (Pu) prices; the drafts (HT/T) are approved into them (State 1).
+CREATE TABLE GoodPriceTypeH (PId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NULL, Pref nvarchar(100) NULL)
+GO
+CREATE TABLE GoodPriceType (PId int NOT NULL, GoodCode nvarchar(30) NOT NULL, Pfprice float NULL, Psprice float NULL, Puprice float NULL, PRIMARY KEY (PId, GoodCode))
+GO
+CREATE TABLE GoodPriceTypeHT (
+    PId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NULL, Pref nvarchar(100) NULL,
+    UserCodeS int NULL, UserNameS nvarchar(100) NULL, State smallint NULL, UserCodeA int NULL, UserNameA nvarchar(100) NULL
+)
+GO
+CREATE TABLE GoodPriceTypeT (PId int NOT NULL, GoodCode nvarchar(30) NOT NULL, Pfprice float NULL, Psprice float NULL, Puprice float NULL, PRIMARY KEY (PId, GoodCode))
+GO

@@ -1,0 +1,166 @@
+-- 014_Config: receipt/delivery types, notices, payroll setup tables, salary journal accounts, type groups, code change.
+IF OBJECT_ID('I_RDTypeClass') IS NULL
+CREATE TABLE I_RDTypeClass (
+    ClassCode smallint NOT NULL PRIMARY KEY,
+    ClassName nvarchar(100) NOT NULL
+)
+GO
+IF OBJECT_ID('GoodRDType') IS NULL
+CREATE TABLE GoodRDType (
+    RDType smallint NOT NULL,
+    RecDlvType smallint NOT NULL,
+    RecDlvTypeDsc nvarchar(100) NOT NULL,
+    BackFlag bit NOT NULL DEFAULT 0,
+    RDClassCode smallint NULL,
+    DetailNo smallint NULL,
+    DetailName nvarchar(50) NULL,
+    PrjDetailType smallint NULL,
+    PrjDetailName nvarchar(50) NULL,
+    SecondUnitFlag bit NOT NULL DEFAULT 0,
+    TransFlag bit NOT NULL DEFAULT 0,
+    BaseFlag bit NOT NULL DEFAULT 0,
+    BaseTypeClass smallint NULL,
+    BaseName nvarchar(50) NULL,
+    BaseTypeNo smallint NULL,
+    BHReterive bit NOT NULL DEFAULT 0,
+    BIReterive bit NOT NULL DEFAULT 0,
+    DRType smallint NULL,
+    DlvRecType smallint NULL,
+    DRInvCode int NULL,
+    BatchFlag bit NOT NULL DEFAULT 0,
+    BatchEdit bit NOT NULL DEFAULT 0,
+    CopyTo nvarchar(50) NULL,
+    OK1 nvarchar(50) NULL,
+    OK2 nvarchar(50) NULL,
+    OK3 nvarchar(50) NULL,
+    OK4 nvarchar(50) NULL,
+    OK5 nvarchar(50) NULL,
+    PRIMARY KEY (RDType, RecDlvType)
+)
+GO
+CREATE TABLE Z_Notify (
+    NId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    SysCode smallint NOT NULL,
+    Description nvarchar(1000) NULL,
+    TimeShow int NULL,
+    FDate int NULL,
+    TDate int NULL
+)
+GO
+CREATE VIEW Z_vwUsers
+AS
+SELECT UserCode, UserName, UserID, DeveloperFlag, Died FROM Z_Users
+GO
+CREATE VIEW Z_vwUserSys
+AS
+SELECT us.UserTypeCode, t.UserTypeDesc, us.UserCode, u.UserName, us.SysCode
+FROM Z_Usersys us LEFT JOIN Z_UserType t ON t.SysCode = us.SysCode AND t.UserTypeCode = us.UserTypeCode LEFT JOIN Z_Users u ON u.UserCode = us.UserCode
+GO
+IF OBJECT_ID('P_ActionSetup') IS NULL
+CREATE TABLE P_ActionSetup (
+    IsYMinText bit NOT NULL DEFAULT 0, HourORMinute smallint NULL, Header smallint NULL, RecordLen int NULL, Delemiter nvarchar(5) NULL,
+    f1L int NULL, f2L int NULL, f3L int NULL, f4L int NULL, f5L int NULL, f6L int NULL, f7L int NULL, f8L int NULL, f9L int NULL, f10L int NULL,
+    f11L int NULL, f12L int NULL, f13L int NULL, f14L int NULL, f15L int NULL, f16L int NULL, f17L int NULL, f18L int NULL, f19L int NULL, f20L int NULL,
+    f21L int NULL, f22L int NULL, f23L int NULL, f24L int NULL, f25L int NULL, f26L int NULL, f27L int NULL, f28L int NULL, f29L int NULL, f30L int NULL,
+    f31L int NULL, f32L int NULL, f33L int NULL, f34L int NULL, f35L int NULL, f36L int NULL, f37L int NULL, f38L int NULL, f39L int NULL, f40L int NULL
+)
+GO
+IF OBJECT_ID('P_ActionSql') IS NULL
+CREATE TABLE P_ActionSql (
+    Yeeaar nvarchar(200) NULL, Moonth nvarchar(200) NULL, Pcode nvarchar(200) NULL, Night nvarchar(200) NULL, DefWork nvarchar(200) NULL,
+    VacWiths nvarchar(200) NULL, VacNons nvarchar(200) NULL, Absence nvarchar(200) NULL, Friday nvarchar(200) NULL, Disease nvarchar(200) NULL,
+    Trafic nvarchar(200) NULL, Lunch nvarchar(200) NULL, DefLunch nvarchar(200) NULL, Mision nvarchar(200) NULL, PrePay nvarchar(200) NULL,
+    Shift nvarchar(200) NULL, Seek nvarchar(200) NULL, IsCalc nvarchar(200) NULL, OverHoliday nvarchar(200) NULL, ShiftTime nvarchar(200) NULL,
+    NCOther1 nvarchar(200) NULL, NCOther2 nvarchar(200) NULL, NCOther3 nvarchar(200) NULL, DefWash nvarchar(200) NULL
+)
+GO
+INSERT INTO P_ActionSetup (IsYMinText) SELECT 0 WHERE NOT EXISTS (SELECT * FROM P_ActionSetup)
+GO
+INSERT INTO P_ActionSql (Yeeaar) SELECT NULL WHERE NOT EXISTS (SELECT * FROM P_ActionSql)
+GO
+IF OBJECT_ID('P_SalSetup') IS NULL
+CREATE TABLE P_SalSetup (
+    Keycode int NOT NULL PRIMARY KEY,
+    KeyDesc nvarchar(100) NULL,
+    sal1 float NOT NULL DEFAULT 0, sal2 float NOT NULL DEFAULT 0, sal3 float NOT NULL DEFAULT 0, sal4 float NOT NULL DEFAULT 0,
+    sal5 float NOT NULL DEFAULT 0, sal6 float NOT NULL DEFAULT 0, sal7 float NOT NULL DEFAULT 0, sal8 float NOT NULL DEFAULT 0,
+    sal9 float NOT NULL DEFAULT 0, sal10 float NOT NULL DEFAULT 0, sal11 float NOT NULL DEFAULT 0, sal12 float NOT NULL DEFAULT 0
+)
+GO
+-- Salary journal: debit accounts per cost group (1) and credit accounts (2) of each salary field.
+CREATE TABLE p_DSalaryAcc1 (
+    FName nvarchar(50) NOT NULL,
+    AstGroupCode int NOT NULL,
+    Ast int NULL,
+    DescR nvarchar(200) NULL,
+    FNamef nvarchar(100) NULL,
+    PRIMARY KEY (FName, AstGroupCode)
+)
+GO
+CREATE TABLE p_DSalaryAcc2 (
+    FName nvarchar(50) NOT NULL PRIMARY KEY,
+    FNamef nvarchar(100) NULL,
+    Ast int NULL,
+    DescR nvarchar(200) NULL
+)
+GO
+CREATE VIEW P_vwDSalaryAcc1
+AS
+SELECT d.FNamef, d.Ast, a.AstAccDesc, d.DescR, d.FName, d.AstGroupCode FROM p_DSalaryAcc1 d LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.Ast
+GO
+CREATE VIEW P_vwDSalaryAcc2
+AS
+SELECT d.FNamef, d.Ast, a.AstAccDesc, d.FName AS FieldName, d.DescR, d.FName FROM p_DSalaryAcc2 d LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.Ast
+GO
+CREATE TABLE TypeGroups (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TGCode int NOT NULL,
+    TGName nvarchar(100) NULL
+)
+GO
+-- TypeMode 1 base types, 2 receipt types, 3 delivery types, 4 invoice types.
+CREATE TABLE TypeGroupsAccess (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeMode smallint NOT NULL,
+    TypeNo smallint NOT NULL,
+    TGCode int NOT NULL
+)
+GO
+-- The types of a mode (all, or one TypeNo) against every group; id is the access row, null where the type is not in the group.
+-- @Access 1 keeps the granted pairs only, 0 the others, null all.
+CREATE PROCEDURE Z_spTypeGroupsAccess @Mode smallint, @TypeNo smallint, @Access smallint
+AS
+SELECT a.Id AS id, t.TypeNo, t.TypeName, g.TGCode, g.TGName, CASE WHEN a.Id IS NULL THEN 0 ELSE 1 END AS Access
+FROM (SELECT TypeNo, TypeDsc AS TypeName FROM BaseType WHERE @Mode = 1
+      UNION ALL SELECT RecDlvType, RecDlvTypeDsc FROM GoodRDType WHERE @Mode = 2 AND RDType = 1
+      UNION ALL SELECT RecDlvType, RecDlvTypeDsc FROM GoodRDType WHERE @Mode = 3 AND RDType = 2
+      UNION ALL SELECT TypeNo, TypeDsc FROM FactType WHERE @Mode = 4) t
+CROSS JOIN (SELECT DISTINCT TGCode, TGName FROM TypeGroups) g
+LEFT JOIN TypeGroupsAccess a ON a.TypeMode = @Mode AND a.TypeNo = t.TypeNo AND a.TGCode = g.TGCode
+WHERE (@TypeNo = 0 OR t.TypeNo = @TypeNo)
+  AND (@Access IS NULL OR (@Access = 1 AND a.Id IS NOT NULL) OR (@Access = 0 AND a.Id IS NULL))
+ORDER BY t.TypeNo, g.TGCode
+GO
+-- Replaces a code everywhere it is kept: @Mode 1 a detail-account code (columns DetailCode), 2 a good code (columns GoodCode).
+CREATE PROCEDURE dbo.CodeChange @Old nvarchar(30), @New nvarchar(30), @Mode smallint
+AS
+BEGIN
+    DECLARE @Col sysname, @Tab sysname, @Sql nvarchar(1000)
+    SET @Col = CASE WHEN @Mode = 1 THEN 'DetailCode' ELSE 'GoodCode' END
+    IF @Mode = 2 AND EXISTS (SELECT * FROM Good WHERE GoodCode = @New)
+    BEGIN
+        RAISERROR (N'كد جديد قبلا تعريف شده است', 16, 1)
+        RETURN
+    END
+    SELECT c.TABLE_NAME INTO #CodeTables FROM INFORMATION_SCHEMA.COLUMNS c JOIN INFORMATION_SCHEMA.TABLES t ON t.TABLE_NAME = c.TABLE_NAME
+    WHERE c.COLUMN_NAME = @Col AND t.TABLE_TYPE = 'BASE TABLE'
+    WHILE EXISTS (SELECT * FROM #CodeTables)
+    BEGIN
+        SELECT TOP 1 @Tab = TABLE_NAME FROM #CodeTables
+        SET @Sql = 'UPDATE [' + @Tab + '] SET [' + @Col + '] = @N WHERE [' + @Col + '] = @O'
+        EXEC sp_executesql @Sql, N'@N nvarchar(30), @O nvarchar(30)', @New, @Old
+        DELETE FROM #CodeTables WHERE TABLE_NAME = @Tab
+    END
+    DROP TABLE #CodeTables
+END
+GO
