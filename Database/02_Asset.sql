@@ -80,8 +80,6 @@ CREATE TABLE A_Arz (
     BaseFlag bit NOT NULL DEFAULT 0, BaseRate float NULL
 )
 GO
-IF COL_LENGTH('GoodCategory', 'CatclassCode') IS NULL ALTER TABLE GoodCategory ADD CatclassCode smallint NULL
-GO
 INSERT INTO As_BaseDefaultNO (firstNO, CaptionStatusUse, CaptionStatusUnUse, Percentunuse, Percentdispose) VALUES ('1', N'در حال استفاده', N'بلا استفاده', 0, 0)
 GO
 INSERT INTO As_BaseQlfs (qlfs) VALUES (N'فروش')

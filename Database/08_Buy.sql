@@ -60,14 +60,6 @@ CREATE TABLE BGoodAwardRH (AId int NOT NULL PRIMARY KEY, InDate int NULL, FromDa
 GO
 CREATE TABLE BGoodAwardR (AId int NOT NULL, GoodCode nvarchar(30) NOT NULL, gcount float NULL, gaward float NULL, PRIMARY KEY (AId, GoodCode))
 GO
-ALTER TABLE GoodCreditH ADD InDate int NULL, InvClass smallint NULL, Aref nvarchar(100) NULL
-GO
-ALTER TABLE BGoodCreditH ADD InDate int NULL, Aref nvarchar(100) NULL
-GO
-ALTER TABLE GoodCredit ADD gcount float NULL
-GO
-ALTER TABLE BGoodCredit ADD gcount float NULL
-GO
 -- Price circulars: purchase (Pf), sale (Ps) and consumer (Pu) prices; the drafts (HT/T) are approved into them (State 1).
 CREATE TABLE GoodPriceTypeH (PId int NOT NULL PRIMARY KEY, InDate int NULL, FromDate int NOT NULL, ToDate int NULL, Pref nvarchar(100) NULL)
 GO

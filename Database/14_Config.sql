@@ -164,3 +164,15 @@ BEGIN
     DROP TABLE #CodeTables
 END
 GO
+-- For 002_Asset and 008_Buy, on tables that 11_ZenriRia.sql and 13_Reports.sql make (they run after 02 and 08):
+-- asset names are goods of the categories of class 4; circular headers keep their date, branch class and reference, credit lines their count.
+IF COL_LENGTH('GoodCategory', 'CatclassCode') IS NULL ALTER TABLE GoodCategory ADD CatclassCode smallint NULL
+GO
+IF COL_LENGTH('GoodCreditH', 'Aref') IS NULL ALTER TABLE GoodCreditH ADD InDate int NULL, InvClass smallint NULL, Aref nvarchar(100) NULL
+GO
+IF COL_LENGTH('BGoodCreditH', 'Aref') IS NULL ALTER TABLE BGoodCreditH ADD InDate int NULL, Aref nvarchar(100) NULL
+GO
+IF COL_LENGTH('GoodCredit', 'gcount') IS NULL ALTER TABLE GoodCredit ADD gcount float NULL
+GO
+IF COL_LENGTH('BGoodCredit', 'gcount') IS NULL ALTER TABLE BGoodCredit ADD gcount float NULL
+GO
