@@ -62,6 +62,7 @@ Public Class FrmImport
             FlxScr.Item(I, ColRowId) = I
         Next
         FlxScr.Redraw = RedrawSettings.True
+        Exit Sub
 LocalError:
 
         If Not CheckAdoErr(Err, ecADOError, False) Then

@@ -62,6 +62,7 @@ Public Class FrmImportDlv
         ' too.
         FlxDst.Rows.Count = 1
         FlxScr.Rows = 1
+        Exit Sub
 ErrPointLatest:
 
         If CheckAdoErr(Err, mProcRejector, False) Then GoTo ErrPointstartup

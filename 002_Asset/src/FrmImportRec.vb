@@ -81,7 +81,7 @@ Public Class FrmImportRec
         ' FlxDst keeps only its header row.
         FlxDst.Rows.Count = 1
         FlxScr.Rows = 1
-
+        Exit Sub
 LocalError:
         If Not SQLLib.CheckAdoErr(Err, SerrIdx, False) Then
             If Not SQLLib.CheckVBErr(SerrIdx) Then

@@ -48,7 +48,7 @@ Err_Renamed:
 
         Dim iCR As Integer
         ' With no records, Current is Nothing and the lookup raises an error that is caught below.
-        Dim strSql As String = "DELETE * FROM A_Arz WHERE ACode =" & datPrimaryRSSource.Current("ACode")
+        Dim strSql As String = "DELETE FROM A_Arz WHERE ACode =" & datPrimaryRSSource.Current("ACode")
         iCR = ExecuteX(strSql)
         datPrimaryRSSource.ResetBindings(False)
         If iCR < 0 Then

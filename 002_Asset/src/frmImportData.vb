@@ -34,7 +34,7 @@ Partial Public Class frmImportData
     ''' inside this form. Unlike the controls, they are not declared WithEvents, so no Handles
     ''' clause can bind to them.
     ''' </summary>
-    Dim oper As Global.Asset.Asset.BaseClass.Operation
+    Dim oper As New Global.Asset.Asset.BaseClass.Operation
     ''' <summary>
     ''' Holds Nothing until some code assigns a table to it. Read it only after that.
     ''' </summary>

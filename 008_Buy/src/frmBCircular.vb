@@ -589,7 +589,7 @@ RollBackLabel:
     End Sub
     Private Sub ToolStripcredit_Click(sender As Object, e As EventArgs) Handles ToolStripcredit.Click
         Dim Inst As New frmBCircularWithCredit
-        Inst.OutcallOnlyCrdit(enmCircular.GoodCredit, FlexDetail, Me, txtAref.Text, mskFromdate.Text, mskTodate.Text, mskindate.Text)
+        Inst.OutcallOnlyCrdit(enmCircular.BGoodCredit, FlexDetail, Me, txtAref.Text, mskFromdate.Text, mskTodate.Text, mskindate.Text)
     End Sub
     Private Sub TlbExcel_Click(sender As Object, e As EventArgs) Handles TlbExcel.Click
         'Save file to excel

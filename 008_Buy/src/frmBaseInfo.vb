@@ -39,7 +39,7 @@ Friend Class frmBaseInfo
 
         ' Position 0 is taken as no matching row, so the entry is new (state 2); otherwise the
         ' row's description is loaded and the code locked for editing (state 3).
-        If FormName_.dtcBaseSource.Position = 0 Then
+        If FormName_.dtcBaseSource.Position = -1 Then
             state = 2
         Else
 
@@ -142,7 +142,7 @@ Friend Class frmBaseInfo
             ParrentForm.dtcBaseSource.Position = ParrentForm.dtcBaseSource.find("BaseCode", CDbl(BaseCode.Text))
             ' Quotes in the description are doubled; the code goes in unquoted, so it relies on
             ' the IsNormal check above.
-            sql = "UPDATE G_Base SET BaseDesc= '" & Replace(BaseDesc.Text, "'", "''") & "' WHERE BaseCode =" & BaseCode.Text
+            sql = "UPDATE G_Base SET BaseDesc= '" & Replace(BaseDesc.Text, "'", "''") & "' WHERE BaseType =" & CurBaseKind & " AND BaseCode =" & BaseCode.Text
             x = SQLLib.ExecuteX(sql, False, 200, False, True, 0, Nothing)
             ' A negative result from ExecuteX keeps the dialog open.
             If x < 0 Then

@@ -115,7 +115,7 @@ Friend Class frmBases
 
         ' A raised error and a negative ExecuteX result both end at the same message.
         On Error GoTo DeleteError
-        deleteQuery = "DELETE * FROM G_Base" & " WHERE  BaseType =" & Me.dtcBaseSource.Current("BaseType")
+        deleteQuery = "DELETE FROM G_Base" & " WHERE  BaseType =" & Me.dtcBaseSource.Current("BaseType") & " AND BaseCode =" & Me.dtcBaseSource.Current("BaseCode")
         lError = SQLLib.ExecuteX(deleteQuery)
         If lError < 0 Then
             GoTo DeleteError

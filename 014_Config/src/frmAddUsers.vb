@@ -37,7 +37,7 @@ Partial Friend Class frmAddUsers
         Next
 
         If ChkDevelop.CheckState = System.Windows.Forms.CheckState.Checked Then
-            JMPUB.Tools.ReportFGOLE("(Select  UserCode, UserName, dbo.EncodeDecode(Password,1) As Password, UserID, DeveloperFlag, Died, kos, number, ReaderAll, iLandPwd, EMail, PersonelCode, OTP, EXPOTP ,Case When isnull(kos,0) = 0 then 'نامشخص' when isnull(kos,0) = 1 then 'صدور' when  isnull(kos,0) = 2 then 'انتخاب و صدور' end as kosdesc,0 as found from Z_Users ) T ", fgList, "Died=" & 1, False, True, False)
+            JMPUB.Tools.ReportFGOLE("(Select  UserCode, UserName, dbo.EncodeDecode(Password,1) As Password, UserID, DeveloperFlag, Died, kos, number, ReaderAll, iLandPwd, EMail, PersonelCode, OTP, EXPOTP ,Case When isnull(kos,0) = 0 then 'نامشخص' when isnull(kos,0) = 1 then 'صدور' when  isnull(kos,0) = 2 then 'انتخاب و صدور' end as kosdesc,0 as found from Z_Users ) T ", fgList, "Died=" & 0, False, True, False)
         Else
             JMPUB.Tools.ReportFGOLE("(Select  UserCode, UserName, dbo.EncodeDecode(Password,1) As Password, UserID, DeveloperFlag, Died, kos, number, ReaderAll, iLandPwd, EMail, PersonelCode, OTP, EXPOTP ,Case When isnull(kos,0) = 0 then 'نامشخص' when isnull(kos,0) = 1 then 'صدور' when  isnull(kos,0) = 2 then 'انتخاب و صدور' end as kosdesc,0 as found from Z_Users ) T ", fgList, , False, True, False)
         End If

@@ -50,7 +50,7 @@ Friend Class frmAstIdentDetailAllow
         End If
         ' pf must be set before Exit is clicked. It is re-enabled whether or not the changes were
         ' saved.
-        Me.pf.Enabled = True
+        If Me.pf IsNot Nothing Then Me.pf.Enabled = True
         Me.Close()
     End Sub
 

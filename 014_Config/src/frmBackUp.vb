@@ -7,7 +7,7 @@ Friend Class frmBackUp
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 		With Me.CommonDialog1Open
 			.Title = "Open"
-			.Filter = "BackUp File *.*"
+			.Filter = "BackUp File|*.*"
 			.ShowDialog()
 			If Len(.FileName) = 0 Then Exit Sub
 			Me.Text1.Text = .FileName
@@ -28,7 +28,7 @@ Friend Class frmBackUp
 		Me.Cursor = Cursors.WaitCursor
 		' Single quotes are doubled so a path containing one cannot end the T-SQL literal. The
 		' database server writes this file, so the path must be reachable from the server.
-		msg = "backup database  misdb to disk =  '" & Text1.Text.Replace("'", "''") & "' "
+		msg = "backup database  [" & JMPUB.Pub1.objConnect.DatabaseName & "] to disk =  '" & Text1.Text.Replace("'", "''") & "' "
 		Result = JMPUB.SQLLib.ExecuteX(msg, False, 1200, False, True, 0, Nothing)
 		Me.Cursor = Cursors.Default
 		' A negative result falls through to ErrHandler and is reported like a raised error.

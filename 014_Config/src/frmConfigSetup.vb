@@ -223,7 +223,7 @@ Err_ins:
         End If
 
 
-        If IsDBNull(dt.Rows(0).Item("Arm1")) And ShowDefaultImage = 1 Then
+        If IsDBNull(dt.Rows(0).Item("Arm2")) And ShowDefaultImage = 1 Then
             Exit Sub
         End If
 

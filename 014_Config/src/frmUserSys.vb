@@ -50,7 +50,7 @@ Friend Class frmUserSys
         t.Commit()
 
         Msg("ثبت شد")
-        Tools.ReportFGOLE("Z_vwusersys", fgList, "syscode=" & DataSysID.SelectedValue, , True, False, -1, 1, t)
+        Tools.ReportFGOLE("Z_vwusersys", fgList, "syscode=" & DataSysID.SelectedValue, , True, False, -1, 1)
         ' Keeps one empty row at the bottom for new entries.
         fgList.Rows = fgList.Rows + 1
 

@@ -26,7 +26,7 @@ Friend Class frmMethodEdit
             Me.Size = Owner.ClientSize
             Me.Show(Owner)
 
-            PubFormChild = New frmMethodTreeNet()
+            PubFormChild = Owner
             Me.pNode_ = CNode
         End If
     End Sub

@@ -43,7 +43,7 @@ Friend Class frmMethodTreeNet
 
     Private Sub CmdOk_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdOk.Click
         Dim mRst As DataTable
-        If CurNode IsNot Nothing And CurNode.Name <> "R0" Then
+        If CurNode IsNot Nothing AndAlso CurNode.Name <> "R0" Then
             mRst = UseX("Method", "GId=" & Mid(CurNode.Name, 2))
             If pCatType = 1 Then
                 ' When WhichOpenForm is 2, the chosen GCode and GId are handed back to the search

@@ -166,7 +166,7 @@ Public Class frmEquipmentInsert
         AssetInfo.SL = Int(Val(txtSL.Text))
         AssetInfo.DW = Cmbdw.Text
         AssetInfo.DJ = CSng(Val(txtdj.Text))
-        AssetInfo.YZ = CSng(Val(txtdj.Text))
+        AssetInfo.YZ = CSng(Val(txtyz.Text))
         AssetInfo.Ljzj = CSng(Val(txtLjzj.Text))
 
         AssetInfo.JZ = CSng(txtJZ.Text)
