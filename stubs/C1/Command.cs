@@ -48,8 +48,10 @@ namespace C1.Win.C1Command
         public Color TabBackColorSelected { get; set; }
     }
 
-    public class C1CommandDock : Panel
+    public class C1CommandDock : Panel, ISupportInitialize
     {
+        public void BeginInit() => SuspendLayout();
+        public void EndInit() => ResumeLayout();
         public int Id { get; set; }
         public FloatHide FloatHide { get; set; }
         public bool AllowFloat { get; set; }

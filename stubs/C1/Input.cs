@@ -178,8 +178,10 @@ namespace C1.Win.C1Input
         public VisualStyle VisualStyle { get; set; }
     }
 
-    public class C1Button : Button
+    public class C1Button : Button, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public VisualStyle VisualStyle { get; set; }
         public VisualStyle VisualStyleBaseStyle { get; set; }
     }
@@ -191,8 +193,10 @@ namespace C1.Win.C1Input
     }
 
     // A button with a main action and a menu of items.
-    public class C1SplitButton : Button
+    public class C1SplitButton : Button, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly ContextMenuStrip menu = new ContextMenuStrip();
         public C1SplitButton() { }
         public ToolStripItemCollection Items => menu.Items;
@@ -237,9 +241,11 @@ namespace C1.Win.C1Input
         }
         static Type FindType(string name)
         {
-            foreach (var a in AppDomain.CurrentDomain.GetAssemblies()) { var t = a.GetType(name, false, true); if (t != null) return t; }
-            var dot = name.IndexOf('.');
-            if (dot > 0) try { return Assembly.Load(name.Substring(0, dot)).GetType(name, false, true); } catch (Exception) { }
+            var t = Type.GetType(name, false, true); if (t != null) return t;
+            var comma = name.IndexOf(','); var tn = comma > 0 ? name.Substring(0, comma).Trim() : name;
+            foreach (var a in AppDomain.CurrentDomain.GetAssemblies()) { t = a.GetType(tn, false, true); if (t != null) return t; }
+            var asm = comma > 0 ? name.Substring(comma + 1).Trim() : tn.IndexOf('.') > 0 ? tn.Substring(0, tn.IndexOf('.')) : null;
+            if (asm != null) try { return Assembly.Load(asm).GetType(tn, false, true); } catch (Exception) { }
             return null;
         }
         public bool DroppedDown => form != null && form.Visible;
