@@ -256,7 +256,7 @@ Partial Friend Class frmBatch
     End Sub
 
     Private Sub InvPlace_Enter(sender As Object, e As EventArgs) Handles InvPlace.Enter
-        Description.SelectAll()
+        InvPlace.SelectAll()
     End Sub
 
     Private Sub InvPlace_KeyDown(sender As Object, EventArgs As KeyEventArgs) Handles InvPlace.KeyDown
@@ -399,7 +399,7 @@ Partial Friend Class frmBatch
                 composite.CreateDocument(printingSystem1)
                 composite.Margins.Left = 0
                 composite.Margins.Right = 0
-                composite.PaperKind = Drawing.Printing.PaperKind.A4
+                composite.PaperKind = System.Drawing.Printing.PaperKind.A4
                 composite.Landscape = True
                 Try
 

@@ -1,0 +1,130 @@
+-- Sale (006): customer sets, unit price lists per detail group, receipt/payment photos.
+-- S_CompanySets: grids take its columns in order (SetID, SetDesc, IntroductionDate).
+CREATE TABLE S_CompanySets (
+    SetID int NOT NULL PRIMARY KEY,
+    SetDesc nvarchar(200) NULL,
+    IntroductionDate nvarchar(10) NULL
+)
+GO
+-- Fee of a good for a detail group (A_detailGroup.GroupId) from an executive date on.
+CREATE TABLE G_DetailGroupGoodFee (
+    groupId int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    ExecutivDate int NOT NULL DEFAULT 0,
+    strExecutivDate nvarchar(10) NULL,
+    Fee float NULL,
+    PRIMARY KEY (groupId, GoodCode, ExecutivDate)
+)
+GO
+-- The goods of a category (0 = all) for the detail group with code @GroupCode, each with its latest fee
+-- (Good.SaleFee when none); oldFee lets frmUnitPricing save only the fees the user changed.
+CREATE PROCEDURE dbo.Sal_spUnitPricing @GroupCode int, @CatCode int
+AS
+SELECT DG.GroupId, DG.groupname, G.GoodCode, G.GoodName, ISNULL(F.Fee, G.SaleFee) AS Fee, F.strExecutivDate, F.ExecutivDate,
+       G.CatCode, ISNULL(F.Fee, G.SaleFee) AS oldFee
+FROM A_detailGroup DG
+CROSS JOIN Good G
+LEFT JOIN G_DetailGroupGoodFee F ON F.groupId = DG.GroupId AND F.GoodCode = G.GoodCode
+     AND F.ExecutivDate = (SELECT MAX(X.ExecutivDate) FROM G_DetailGroupGoodFee X WHERE X.groupId = DG.GroupId AND X.GoodCode = G.GoodCode)
+WHERE DG.groupCode = @GroupCode AND (@CatCode = 0 OR G.CatCode = @CatCode)
+ORDER BY G.CatCode, G.GoodCode
+GO
+-- The saved price lists: one row per detail group and executive date.
+CREATE PROCEDURE dbo.sal_vuUnitPricingDetail
+AS
+SELECT DISTINCT DG.groupCode AS GCode, DG.groupname AS GName, F.strExecutivDate AS StrDate, F.groupId AS idCode, F.ExecutivDate
+FROM G_DetailGroupGoodFee F
+JOIN A_detailGroup DG ON DG.GroupId = F.groupId
+ORDER BY F.ExecutivDate DESC, DG.groupCode
+GO
+-- One saved price list (group @GroupId, date @StrDate) in the shape of Sal_spUnitPricing.
+CREATE PROCEDURE dbo.Sal_spUnitPricingfromDetail @GroupId int, @GroupName nvarchar(200), @StrDate nvarchar(10)
+AS
+SELECT F.groupId AS GroupId, @GroupName AS groupname, F.GoodCode, G.GoodName, F.Fee, F.strExecutivDate, F.ExecutivDate, G.CatCode, F.Fee AS oldFee
+FROM G_DetailGroupGoodFee F
+JOIN Good G ON G.GoodCode = F.GoodCode
+WHERE F.groupId = @GroupId AND F.strExecutivDate = @StrDate
+ORDER BY G.CatCode, F.GoodCode
+GO
+-- Scanned or loaded picture of a receipt/payment (RecPay.idRP).
+CREATE TABLE R_RPPhoto (
+    idRP int NOT NULL PRIMARY KEY,
+    Photo image NULL
+)
+GO
+-- Stores a picture for row @PCode of @TableName: @UpdateFlag = 1 replaces the existing one, 0 inserts it.
+CREATE PROCEDURE dbo.SaveImageBarcode @PCode int, @Photo image, @UpdateFlag bit, @TableName varchar(5000)
+AS
+BEGIN
+    IF @TableName = 'R_RPPhoto'
+    BEGIN
+        IF @UpdateFlag = 1
+            UPDATE R_RPPhoto SET Photo = @Photo WHERE idRP = @PCode
+        ELSE
+            INSERT INTO R_RPPhoto (idRP, Photo) VALUES (@PCode, @Photo)
+    END
+END
+GO
+-- Chart of accounts edited by frmAccDefinition/frmAccTree and the frmMod* dialogs: group (GrpType 1..3) > subgroup > total > assistant.
+-- 13_Reports.sql makes shorter versions of the last three only when none exist.
+CREATE TABLE A_AccGroup (
+    GrpCode int NOT NULL PRIMARY KEY,
+    GrpDesc nvarchar(200) NOT NULL,
+    GrpType smallint NOT NULL,
+    TarazId smallint NULL,
+    SumDesc nvarchar(200) NULL,
+    SumFlag bit NULL
+)
+GO
+CREATE TABLE A_AccSubGroup (
+    SubGrpCode int NOT NULL PRIMARY KEY,
+    SubGrpDesc nvarchar(200) NOT NULL,
+    GrpCode int NULL
+)
+GO
+-- AccNature: 0, 1 or 2 as the three nature buttons of frmModTotalAcc.
+CREATE TABLE A_TotalAccIdent (
+    TotalAccCode int NOT NULL PRIMARY KEY,
+    TotalAccDesc nvarchar(200) NOT NULL,
+    SubGrpCode int NULL,
+    AccNature smallint NULL
+)
+GO
+-- AccCondition 0..3: 0 = a detail account is required at that level (stored inverted by frmModAstAcc).
+CREATE TABLE A_AstAccIdent (
+    AstAccCode int NOT NULL PRIMARY KEY,
+    AstAccDesc nvarchar(200) NOT NULL,
+    TotalAccCode int NULL,
+    GovCoBudgetMap int NULL,
+    AccCondition smallint NULL,
+    AutoDocFlag bit NULL,
+    AccCondition2 smallint NULL,
+    AccCondition3 smallint NULL
+)
+GO
+-- Grids take these columns by name (fgAccTotal, fgAccDetails).
+CREATE VIEW A_vwTotalAccIdent
+AS
+SELECT TotalAccCode, TotalAccDesc, AccNature, SubGrpCode FROM A_TotalAccIdent
+GO
+CREATE VIEW A_vwAstAccIdent
+AS
+SELECT AstAccCode, AstAccDesc, AccCondition, AccCondition2, AccCondition3, AutoDocFlag, TotalAccCode, GovCoBudgetMap FROM A_AstAccIdent
+GO
+-- The four levels that 005 frmAccSrch walks down: each row's Code is the Parent of the next level.
+CREATE VIEW Z_AccSrch_v1
+AS
+SELECT GrpCode AS Code, GrpDesc AS Dsc, GrpType AS Parent FROM A_AccGroup
+GO
+CREATE VIEW Z_AccSrch_v2
+AS
+SELECT SubGrpCode AS Code, SubGrpDesc AS Dsc, GrpCode AS Parent FROM A_AccSubGroup
+GO
+CREATE VIEW Z_AccSrch_v3
+AS
+SELECT TotalAccCode AS Code, TotalAccDesc AS Dsc, SubGrpCode AS Parent FROM A_TotalAccIdent
+GO
+CREATE VIEW Z_AccSrch_v4
+AS
+SELECT AstAccCode AS Code, AstAccDesc AS Dsc, TotalAccCode AS Parent FROM A_AstAccIdent
+GO
