@@ -83,7 +83,7 @@ namespace C1.Win.C1Input
     // A text box that holds a typed value and shows it formatted.
     public class C1TextBox : TextBox, ISupportInitialize
     {
-        object value; bool setting;
+        object value; bool setting, edited;
         public C1TextBox()
         {
             DisplayFormat.Changed = () => ShowValue(); EditFormat.Changed = () => { };
@@ -122,13 +122,19 @@ namespace C1.Win.C1Input
         {
             get
             {
-                if (!setting) value = ParseText(Text);
+                if (edited && !setting) { value = ParseText(Text); edited = false; }
                 return value;
             }
-            set { this.value = value; ShowValue(); ValueChanged?.Invoke(this, EventArgs.Empty); }
+            set { this.value = value; edited = false; ShowValue(); ValueChanged?.Invoke(this, EventArgs.Empty); }
+        }
+        protected override void OnTextChanged(EventArgs e) { if (!setting) edited = true; base.OnTextChanged(e); }
+        protected override void OnValidated(EventArgs e)
+        {
+            if (edited) { var old = value; var v = Value; ShowValue(); if (!Equals(old, v)) ValueChanged?.Invoke(this, EventArgs.Empty); }
+            base.OnValidated(e);
         }
         public bool ValueIsDbNull => Value == null || Value is DBNull;
-        public void UpdateValueWithCurrentText() => value = ParseText(Text);
+        public void UpdateValueWithCurrentText() { value = ParseText(Text); edited = false; }
         protected virtual object ParseText(string t)
         {
             if (TrimStart) t = t.TrimStart();
