@@ -119,7 +119,7 @@ SELECT F.sequence AS RowNo, ISNULL(F.persianName, F.fieldName) AS persianName, O
        T.Description AS typeDesc, F.id, F.typeId, CAST(NULL AS nvarchar(200)) AS Value2Ret, F.defaultOperatorId AS operatorId,
        CAST(NULL AS nvarchar(200)) AS ParamValue, CAST(NULL AS nvarchar(400)) AS condText, F.fieldClass, F.sequence,
        F.searchFieldType, F.comboSql, F.DynamicName, F.reportId, F.fieldName, F.defaultValue, F.orderType,
-       F.preconditionFlag, F.FixeDefault, F.defaultOperatorId
+       F.preconditionFlag, F.FixeDefault
 FROM Z_ReportField F
 LEFT JOIN Z_ReportOperator O ON O.operatorID = F.defaultOperatorId AND O.typeID = F.typeId
 LEFT JOIN Z_ReportDataType T ON T.typeId = F.typeId
