@@ -84,7 +84,7 @@ Friend Class frmScanMain
     ''' Returning True swallows the message. Only messages TWAIN does not recognise (Not) go on to
     ''' normal window handling.
     ''' </summary>
-    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+    Private Function PreFilterMessage(ByRef m As System.Windows.Forms.Message) As Boolean Implements IMessageFilter.PreFilterMessage
         Select Case tw.PassMessage(m)
             Case TwainCommand.TransferReady
                 ' Pictures are transferred before the source is closed. Each entry is an IntPtr
@@ -302,7 +302,7 @@ Friend Class frmScanMain
         ' Assigning the same image again forces a redraw. An image must already be shown.
         Dim originalImage As Image = RecImage.Image
 
-        RecImage.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
+        RecImage.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
         RecImage.Image = originalImage
 
     End Sub
@@ -365,10 +365,10 @@ Friend Class frmScanMain
     End Function
 
     Private Sub CmdrotateLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdrotateLeft.Click
-        ' Rotate90FlipNone turns the image clockwise. As with the other button, the image is
+        ' Rotate270FlipNone turns the image counter-clockwise. As with the other button, the image is
         ' reassigned only to trigger a repaint.
         Dim originalImage As Image = RecImage.Image
-        RecImage.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
+        RecImage.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
         RecImage.Image = originalImage
     End Sub
 End Class
