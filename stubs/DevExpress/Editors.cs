@@ -119,6 +119,7 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public bool ShowCaption { get; set; }
+        public new BorderStyles BorderStyle { get; set; }
     }
 
     // A panel that a PopupContainerEdit shows as its drop-down.
