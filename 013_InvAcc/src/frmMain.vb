@@ -241,7 +241,7 @@ Public Class frmMain
 21|اطلاعات ثابت|Config|Config.frmP_Constant1|
 21|تنظيم پارامترهاي اقلام حكم حقوقي|Config|Config.frmP_SalSetup|
 21|فرمت فایلTEXT|Config|Config.frmP_ActionSetup|
-21|P_ActionSql|Config|Config.frmP_ActionSql|
+21|عبارات ورود كاركرد از فايل|Config|Config.frmP_ActionSql|
 21|حساب هاي بدهكار سند حقوق|Config|Config.frmDsalaryAcc1|
 21|سند حقوق- حساب بستانكار|Config|Config.frmDsalaryAcc2|
 21|گروه عامل هزينه|Config|Config.frmCostAstGroup|
@@ -252,7 +252,7 @@ Public Class frmMain
 21|دسترسي به گروهها|Config|Config.frmTypeGroupAccess|
 21|حذف و ثبت مجدد اسناد تغییر وضعیت دریافت و پرداخت|Config|Config.frmRenewRecpaysStatusDocs|
 21|تهيه نسخه پشتيبان|Config|Config.frmBackUp|
-21|frmCreatePatition|Config|Config.frmCreatePatition|
+21|ايجاد پارتيشن سال مالي|Config|Config.frmCreatePatition|
 40|مرور تنظيمات سيستم|Managment|Managment.frmSettingsTree|
 40|روشهاي سيستم|Managment|Managment.frmMethodTreeNet|outcall(1)
 40|ساختار اموال|Managment|Managment.frmMethodTreeNet|outcall(2)
