@@ -428,6 +428,7 @@ Partial Class frmSaleMan
         'nodeImages
         '
         Me.nodeImages.ImageStream = CType(resources.GetObject("nodeImages.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        For ImgNo As Integer = 1 To 6 - Me.nodeImages.Images.Count : Me.nodeImages.Images.Add(New System.Drawing.Bitmap(16, 16)) : Next
         Me.nodeImages.TransparentColor = System.Drawing.Color.Transparent
         Me.nodeImages.Images.SetKeyName(0, "")
         Me.nodeImages.Images.SetKeyName(1, "")
