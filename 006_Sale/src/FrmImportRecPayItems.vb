@@ -311,6 +311,7 @@ Public Class FrmImportRecPayItems
 
 
             RefGrid.AddItem("")
+            RowIndex = RefGrid.Rows - 1
             For J = 0 To fgList.Cols - 1
                 For K = 0 To RefGrid.Cols - 1
                     If fgList.ColumnCollection(J).Name = RefGrid.ColumnCollection(K).Name Then
