@@ -100,7 +100,7 @@ Public Class frmMain
 1|انتقال اطلاعات فایل وزارت بهداشت|Sale|Sale.frmImportfdo|
 1|اطلاعات تکمیلی شعب|Sale|Sale.frmInvPer|outcall(2)
 1|ساخت ديسك وزارتخانه|Sale|Sale.frmMakeFDODisk|
-1|Form2|Sale|Sale.frmPersonelSets|
+1|تخصيص پرسنل به مجموعه ها|Sale|Sale.frmPersonelSets|
 1|معرفي مجموعه ها|Sale|Sale.frmSetIntroduction|
 1|فرم قيمت گذاري جديد|Sale|Sale.frmUnitPricing|
 1|پورسانت ویزیتورها|Sale|Sale.frmVisPorsant|
