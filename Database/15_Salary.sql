@@ -68,7 +68,7 @@ CREATE TABLE P_Constant (
     IsAdvandeMakeDoc bit NULL, DayOfBuyWork float NULL, DocAutoFlag bit NULL, DocDateDay int NULL, GiftPayType smallint NULL,
     IsOverLaw bit NULL, KarAst int NULL, Lunch float NULL, defLunch float NULL, MarideBonAmnt float NULL, MinDayBonAmnt float NULL,
     ShiftType smallint NULL, SinglBonAmnt float NULL, SinglFood float NULL, SuportFood float NULL, TraficAmnt float NULL,
-    TrainBoxPrcnt float NULL, VacTime float NULL
+    TrainBoxPrcnt float NULL, VacTime float NULL, NCTraficCode int NULL, NCLunchCode int NULL, NcDefLunchCode int NULL, NcDefWash int NULL, LastMonth int NULL
 )
 GO
 CREATE TABLE P_SalDesc (
@@ -269,8 +269,8 @@ FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode
 WHERE NOT EXISTS (SELECT 1 FROM P_Fish F WHERE F.OrderId = O.OrderId)
 GO
 INSERT INTO P_CalcMonth (Yeeaar, Moonth) VALUES (1404, 12)
-INSERT INTO P_Constant (CYear, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto)
-VALUES (1405, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'')
+INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto)
+VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'')
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_InsurType (InsurType, InsurDesc, EmpIns, BossIns, IdelIns, InsInCome) VALUES (0, N'تامين اجتماعي', 7, 20, 3, 0)
