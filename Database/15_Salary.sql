@@ -77,6 +77,11 @@ CREATE TABLE P_SalDesc (
     saldesc9 nvarchar(50) NULL, saldesc10 nvarchar(50) NULL, saldesc11 nvarchar(50) NULL, saldesc12 nvarchar(50) NULL
 )
 GO
+-- 1 marks a fixed (continuous) salary item; frmSalaryOrder colours its caption.
+CREATE TABLE P_SalFix (Sal1 smallint NOT NULL DEFAULT 0, Sal2 smallint NOT NULL DEFAULT 0, Sal3 smallint NOT NULL DEFAULT 0, Sal4 smallint NOT NULL DEFAULT 0,
+    Sal5 smallint NOT NULL DEFAULT 0, Sal6 smallint NOT NULL DEFAULT 0, Sal7 smallint NOT NULL DEFAULT 0, Sal8 smallint NOT NULL DEFAULT 0,
+    Sal9 smallint NOT NULL DEFAULT 0, Sal10 smallint NOT NULL DEFAULT 0, Sal11 smallint NOT NULL DEFAULT 0, Sal12 smallint NOT NULL DEFAULT 0)
+GO
 CREATE TABLE P_CostAstGroup (AstGroupCode int NOT NULL PRIMARY KEY, AstGroupDesc nvarchar(200) NULL)
 GO
 CREATE TABLE P_InsurType (InsurType smallint NOT NULL PRIMARY KEY, InsurDesc nvarchar(100) NULL, EmpIns float NULL, BossIns float NULL, IdelIns float NULL, InsInCome float NULL)
@@ -273,6 +278,7 @@ INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsen
 VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'')
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
+INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
 INSERT INTO P_InsurType (InsurType, InsurDesc, EmpIns, BossIns, IdelIns, InsInCome) VALUES (0, N'تامين اجتماعي', 7, 20, 3, 0)
 INSERT INTO P_InsurBranch (BranchCode, BranchDesc, InsurType) VALUES (1, N'شعبه مركزي', 0)
 INSERT INTO P_TaxBranch (BranchCode, BranchDesc, TaxType) VALUES (1, N'حوزه مركزي', 0)
