@@ -196,6 +196,28 @@ RETURN (SELECT A.Pcode, P.Fname, P.Lname FROM P_Action A JOIN P_Personel P ON A.
         WHERE A.Yeeaar = @Y AND A.Moonth = @M AND P.idLeaveCause IS NULL
           AND NOT EXISTS (SELECT 1 FROM P_SalaryOrderLast O WHERE O.Pcode = A.Pcode AND O.CalcYear * 100 + O.CalcMonth <= @Y * 100 + @M))
 GO
+-- Active staff for the person lists of the non-continuous screens (first row "all" is added by the form).
+CREATE PROCEDURE P_spPersonel_All
+AS
+SELECT Pcode, Lname, Fname FROM P_Personel WHERE idLeaveCause IS NULL ORDER BY Pcode
+GO
+-- One row per active person and item of the kind asked for, with the month's stored amount; newFlag = 1 where none is stored.
+CREATE PROCEDURE P_spNCPayDef @Y int, @M int, @PDType int, @PDCode int = NULL, @Pcode int = NULL, @Exist int = 0
+AS
+SELECT P.Pcode AS PCode, P.Fname + ' ' + P.Lname AS PName, N.InAmount, D.PDDesc, N.DescR, D.PDType, D.PDCode, 0 AS changed,
+       CASE WHEN N.PCode IS NULL THEN 1 ELSE 0 END AS newFlag
+FROM P_Personel P
+JOIN P_NcPayDefId D ON D.PDType = @PDType AND (@PDCode IS NULL OR D.PDCode = @PDCode)
+LEFT JOIN P_NCPayDef N ON N.PCode = P.Pcode AND N.Yeeaar = @Y AND N.Moonth = @M AND N.PDType = D.PDType AND N.PDCode = D.PDCode
+WHERE P.idLeaveCause IS NULL AND (@Pcode IS NULL OR P.Pcode = @Pcode) AND (@Exist = 0 OR N.PCode IS NOT NULL)
+ORDER BY P.Pcode, D.PDCode
+GO
+-- Standing claims and debts in frmP_NCPDUsual's column order.
+CREATE VIEW P_vwNCPDUsual AS
+SELECT U.PCode, P.Fname + ' ' + P.Lname AS FullName, U.InAmount, U.PDType, U.PDCode, 0 AS changed, 0 AS newFlag, U.totAmount, U.totPay, U.ActiveFlag, U.idNC,
+       D.PDDesc, D.PayType, U.payDate AS PayDate, U.strPayDate, U.Desc1, U.Desc2, U.BossAmount, U.CalcYear, U.CalcMonth
+FROM P_NCPayDefUsual U JOIN P_Personel P ON U.PCode = P.Pcode JOIN P_NcPayDefId D ON D.PDType = U.PDType AND D.PDCode = U.PDCode
+GO
 CREATE PROCEDURE SaveImage @PCode int, @Photo image, @UpdateFlag bit
 AS
 BEGIN
@@ -274,8 +296,13 @@ FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode
 WHERE NOT EXISTS (SELECT 1 FROM P_Fish F WHERE F.OrderId = O.OrderId)
 GO
 INSERT INTO P_CalcMonth (Yeeaar, Moonth) VALUES (1404, 12)
-INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto)
-VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'')
+INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto,
+    AdvancePercent, IsAdvandeMakeDoc, IsAdvanceAfterLoan, DocAutoFlag, IsOverLaw, GiftPayType, ShiftType, Lunch, defLunch, TraficAmnt, DayOfBuyWork, DocDateDay)
+VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'', 30, 0, 0, 0, 0, 0, 0, 0, 0, 0, 30, 30)
+-- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart).
+INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 2, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, 1, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
