@@ -8,6 +8,13 @@ CREATE TABLE P_Action (
     PRIMARY KEY (Pcode, Yeeaar, Moonth)
 )
 GO
+-- Attendance-file import (frmGetActionNew; edited in Config): field widths, the SQL expression of each work column over c1..c40, and the loaded lines.
+CREATE TABLE P_ActionSetup (Header int NULL, HourORMinute smallint NULL, IsYMinText bit NULL, RecordLen int NULL, f1L int NULL, f2L int NULL, f3L int NULL, f4L int NULL, f5L int NULL, f6L int NULL, f7L int NULL, f8L int NULL, f9L int NULL, f10L int NULL, f11L int NULL, f12L int NULL, f13L int NULL, f14L int NULL, f15L int NULL, f16L int NULL, f17L int NULL, f18L int NULL, f19L int NULL, f20L int NULL, f21L int NULL, f22L int NULL, f23L int NULL, f24L int NULL, f25L int NULL, f26L int NULL, f27L int NULL, f28L int NULL, f29L int NULL, f30L int NULL, f31L int NULL, f32L int NULL, f33L int NULL, f34L int NULL, f35L int NULL, f36L int NULL, f37L int NULL, f38L int NULL, f39L int NULL, f40L int NULL)
+GO
+CREATE TABLE P_ActionSql (Yeeaar nvarchar(200) NULL, Moonth nvarchar(200) NULL, Pcode nvarchar(200) NULL, Work nvarchar(200) NULL, Over nvarchar(200) NULL, Night nvarchar(200) NULL, DefWork nvarchar(200) NULL, VacWithS nvarchar(200) NULL, VacNonS nvarchar(200) NULL, Absence nvarchar(200) NULL, Friday nvarchar(200) NULL, Disease nvarchar(200) NULL, Trafic nvarchar(200) NULL, Lunch nvarchar(200) NULL, DefLunch nvarchar(200) NULL, DefWash nvarchar(200) NULL, Mision nvarchar(200) NULL, PrePay nvarchar(200) NULL, Shift nvarchar(200) NULL, Seek nvarchar(200) NULL, OverHoliday nvarchar(200) NULL, ShiftTime nvarchar(200) NULL)
+GO
+CREATE TABLE P_ActionLoad (c1 nvarchar(100) NULL, c2 nvarchar(100) NULL, c3 nvarchar(100) NULL, c4 nvarchar(100) NULL, c5 nvarchar(100) NULL, c6 nvarchar(100) NULL, c7 nvarchar(100) NULL, c8 nvarchar(100) NULL, c9 nvarchar(100) NULL, c10 nvarchar(100) NULL, c11 nvarchar(100) NULL, c12 nvarchar(100) NULL, c13 nvarchar(100) NULL, c14 nvarchar(100) NULL, c15 nvarchar(100) NULL, c16 nvarchar(100) NULL, c17 nvarchar(100) NULL, c18 nvarchar(100) NULL, c19 nvarchar(100) NULL, c20 nvarchar(100) NULL, c21 nvarchar(100) NULL, c22 nvarchar(100) NULL, c23 nvarchar(100) NULL, c24 nvarchar(100) NULL, c25 nvarchar(100) NULL, c26 nvarchar(100) NULL, c27 nvarchar(100) NULL, c28 nvarchar(100) NULL, c29 nvarchar(100) NULL, c30 nvarchar(100) NULL, c31 nvarchar(100) NULL, c32 nvarchar(100) NULL, c33 nvarchar(100) NULL, c34 nvarchar(100) NULL, c35 nvarchar(100) NULL, c36 nvarchar(100) NULL, c37 nvarchar(100) NULL, c38 nvarchar(100) NULL, c39 nvarchar(100) NULL, c40 nvarchar(100) NULL)
+GO
 CREATE TABLE P_IncOrder (IncRate float NULL, IncAmount float NULL, MinDaySalary float NULL, Yeeaar int NULL, ActDate int NULL, OrderDate int NULL)
 GO
 -- The month whose work is entered now: the one after the last calculated month.
@@ -25,6 +32,24 @@ GO
 CREATE VIEW P_CA_LastFish AS
 SELECT F.Pcode, F.Yeeaar, F.Moonth FROM P_Fish F
 WHERE F.Yeeaar * 100 + F.Moonth = (SELECT MAX(G.Yeeaar * 100 + G.Moonth) FROM P_Fish G WHERE G.Pcode = F.Pcode)
+GO
+-- Staff browsed in frmReviewSalaryOrder, and their final orders (fixed items by P_SalFix, the rest as benefits).
+CREATE VIEW P_vuReviewSalaryOrderH AS
+SELECT P.Pcode, ISNULL(P.Lname, '') AS Lname, ISNULL(P.Fname, '') AS Fname, ISNULL(P.EmployDatestr, '') AS EmployDateStr,
+       CASE P.EmpType WHEN 0 THEN N'رسمي' WHEN 1 THEN N'قراردادي' WHEN 2 THEN N'مامور' WHEN 3 THEN N'پيماني' WHEN 5 THEN N'موقت/شركتي' ELSE N'ساير' END AS emptypedesc,
+       CASE P.Mariage WHEN 1 THEN N'متاهل' ELSE N'مجرد' END AS MariageDesc, ISNULL(I.InsurDesc, '') AS Insurdesc, ISNULL(G.BaseDesc, '') AS Education, ISNULL(P.BDatestr, '') AS Bdate,
+       CASE P.IsAdvance WHEN 1 THEN N'بلي' ELSE N'خير' END AS IsAdvanceDesc
+FROM P_Personel P LEFT JOIN P_InsurType I ON P.InsurType = I.InsurType LEFT JOIN P_Base G ON G.idBase = P.idGradCode
+WHERE P.idLeaveCause IS NULL
+GO
+CREATE VIEW P_vuReviewSalaryOrder AS
+SELECT O.Pcode, ISNULL(O.OrderNo, '') AS OrderNo, ISNULL(O.OrderDatestr, '') AS OrderDateStr, ISNULL(O.ActDatestr, '') AS ActDateStr, ISNULL(C.DepDesc, '') AS DepDesc,
+       ISNULL(J.BaseDesc, '') AS BaseDesc_JobCode, ISNULL(O.CostCode, 0) AS CostCode,
+       CASE WHEN F.Sal1 = 1 THEN ISNULL(O.Sal1, 0) ELSE 0 END + CASE WHEN F.Sal2 = 1 THEN ISNULL(O.Sal2, 0) ELSE 0 END + CASE WHEN F.Sal3 = 1 THEN ISNULL(O.Sal3, 0) ELSE 0 END + CASE WHEN F.Sal4 = 1 THEN ISNULL(O.Sal4, 0) ELSE 0 END + CASE WHEN F.Sal5 = 1 THEN ISNULL(O.Sal5, 0) ELSE 0 END + CASE WHEN F.Sal6 = 1 THEN ISNULL(O.Sal6, 0) ELSE 0 END + CASE WHEN F.Sal7 = 1 THEN ISNULL(O.Sal7, 0) ELSE 0 END + CASE WHEN F.Sal8 = 1 THEN ISNULL(O.Sal8, 0) ELSE 0 END + CASE WHEN F.Sal9 = 1 THEN ISNULL(O.Sal9, 0) ELSE 0 END + CASE WHEN F.Sal10 = 1 THEN ISNULL(O.Sal10, 0) ELSE 0 END + CASE WHEN F.Sal11 = 1 THEN ISNULL(O.Sal11, 0) ELSE 0 END + CASE WHEN F.Sal12 = 1 THEN ISNULL(O.Sal12, 0) ELSE 0 END AS SalConst,
+       CASE WHEN F.Sal1 = 1 THEN 0 ELSE ISNULL(O.Sal1, 0) END + CASE WHEN F.Sal2 = 1 THEN 0 ELSE ISNULL(O.Sal2, 0) END + CASE WHEN F.Sal3 = 1 THEN 0 ELSE ISNULL(O.Sal3, 0) END + CASE WHEN F.Sal4 = 1 THEN 0 ELSE ISNULL(O.Sal4, 0) END + CASE WHEN F.Sal5 = 1 THEN 0 ELSE ISNULL(O.Sal5, 0) END + CASE WHEN F.Sal6 = 1 THEN 0 ELSE ISNULL(O.Sal6, 0) END + CASE WHEN F.Sal7 = 1 THEN 0 ELSE ISNULL(O.Sal7, 0) END + CASE WHEN F.Sal8 = 1 THEN 0 ELSE ISNULL(O.Sal8, 0) END + CASE WHEN F.Sal9 = 1 THEN 0 ELSE ISNULL(O.Sal9, 0) END + CASE WHEN F.Sal10 = 1 THEN 0 ELSE ISNULL(O.Sal10, 0) END + CASE WHEN F.Sal11 = 1 THEN 0 ELSE ISNULL(O.Sal11, 0) END + CASE WHEN F.Sal12 = 1 THEN 0 ELSE ISNULL(O.Sal12, 0) END AS SalMazaya,
+       CASE O.SalaryType WHEN 1 THEN N'ساعتي' WHEN 2 THEN N'روزانه' ELSE N'ماهانه' END AS salaryTypeDesc, ISNULL(O.[Group], 0) AS [Group], ISNULL(O.Base, 0) AS Base, ISNULL(O.EmpLevel, 0) AS EmpLevel,
+       CAST(O.CalcYear AS varchar(4)) + '/' + CAST(O.CalcMonth AS varchar(2)) AS MonthStr, O.OrderId
+FROM P_SalaryOrderLast O CROSS JOIN P_SalFix F LEFT JOIN P_Chart C ON C.DepId = O.DepId LEFT JOIN P_Base J ON J.idBase = O.idJobCode
 GO
 -- Orders with back pay (AutoDelay) whose calculation month is this month or later.
 CREATE FUNCTION P_salaryorderdelay (@Y int, @M int)
