@@ -236,12 +236,17 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         internal override void StyleRow(DataGridViewRow r, int h)
         {
+            if (RowHeight > 0 || CalcRowHeight != null)
+            {
+                var he = new RowHeightEventArgs(h, RowHeight > 0 ? RowHeight : r.Height); CalcRowHeight?.Invoke(this, he);
+                if (he.RowHeight > 0) r.Height = he.RowHeight;
+            }
             if (RowStyle != null)
             {
                 var e = new RowStyleEventArgs(h); RowStyle(this, e);
                 if (!e.Appearance.BackColor.IsEmpty) r.DefaultCellStyle.BackColor = e.Appearance.BackColor;
                 if (!e.Appearance.ForeColor.IsEmpty) r.DefaultCellStyle.ForeColor = e.Appearance.ForeColor;
-                if (e.Appearance.Font != null) r.DefaultCellStyle.Font = e.Appearance.Font;
+                if (e.Appearance.Options.UseFont) r.DefaultCellStyle.Font = e.Appearance.Font;
             }
             if (RowCellStyle != null || CustomRowCellEdit != null)
             {
@@ -253,9 +258,15 @@ namespace DevExpress.XtraGrid.Views.Grid
                     var e = new RowCellStyleEventArgs(h, vis[k], GetRowCellValue(h, vis[k])); RowCellStyle(this, e);
                     if (!e.Appearance.BackColor.IsEmpty) r.Cells[k].Style.BackColor = e.Appearance.BackColor;
                     if (!e.Appearance.ForeColor.IsEmpty) r.Cells[k].Style.ForeColor = e.Appearance.ForeColor;
-                    if (e.Appearance.Font != null) r.Cells[k].Style.Font = e.Appearance.Font;
+                    if (e.Appearance.Options.UseFont) r.Cells[k].Style.Font = e.Appearance.Font;
                 }
             }
+        }
+        internal override RepositoryItem EditorFor(int r, GridColumn c)
+        {
+            var e = new CustomRowCellEditEventArgs(r, c, c.ColumnEdit);
+            CustomRowCellEdit?.Invoke(this, e); CustomRowCellEditForEditing?.Invoke(this, e);
+            return e.RepositoryItem;
         }
         internal override void UiCellClick(int r, int k, MouseEventArgs m)
         {
