@@ -218,6 +218,63 @@ SELECT U.PCode, P.Fname + ' ' + P.Lname AS FullName, U.InAmount, U.PDType, U.PDC
        D.PDDesc, D.PayType, U.payDate AS PayDate, U.strPayDate, U.Desc1, U.Desc2, U.BossAmount, U.CalcYear, U.CalcMonth
 FROM P_NCPayDefUsual U JOIN P_Personel P ON U.PCode = P.Pcode JOIN P_NcPayDefId D ON D.PDType = U.PDType AND D.PDCode = U.PDCode
 GO
+-- The month's advance: @Percent of the fixed pay of the order in force, for active staff taking advances (IsAdvance = 1);
+-- with @AfterLoan the month's instalments (P_NCPayDefUsual, deductions) are taken off first.
+CREATE PROCEDURE PF75_P1 @Y int, @M int, @Ast int, @Detail int, @Percent float, @AfterLoan int
+AS
+BEGIN
+    DELETE FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M
+    INSERT INTO P_Advance (Yeeaar, Moonth, Pcode, Advance, AstAccCred, DetailAccCred)
+    SELECT @Y, @M, P.Pcode,
+           ROUND((ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0)) * @Percent / 100
+                 - CASE WHEN @AfterLoan = 1 THEN ISNULL((SELECT SUM(U.InAmount) FROM P_NCPayDefUsual U WHERE U.PCode = P.Pcode AND U.PDType = 0 AND U.ActiveFlag = 1), 0) ELSE 0 END, 0),
+           NULLIF(@Ast, 0), NULLIF(@Detail, 0)
+    FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
+    WHERE P.idLeaveCause IS NULL AND P.IsAdvance = 1
+      AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode AND L.CalcYear * 100 + L.CalcMonth <= @Y * 100 + @M)
+    DELETE FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M AND Advance <= 0
+    SELECT COUNT(*) AS Cnt FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M
+END
+GO
+-- Annual bonus: @Basis 0 = base pay (Sal1), otherwise the whole fixed pay; days worked in the year (from P_Fish, or
+-- from the hire date when @DayBasis > 0) over 365 of twice the monthly pay, capped at @Max; tax on the part above @TaxFree.
+CREATE PROCEDURE P_GI_002 @Y int, @M int, @Max float, @TaxFree float, @Round int, @Basis int, @DayBasis int, @Stored int
+AS
+BEGIN
+    DELETE FROM P_PGift WHERE Yeeaar = @Y
+    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, ActDay, FixSalary)
+    SELECT @Y, @M, P.Pcode,
+           CASE WHEN @DayBasis = 0 THEN ISNULL((SELECT SUM(F.WorkDays) FROM P_Fish F WHERE F.Pcode = P.Pcode AND F.Yeeaar = @Y), 0) ELSE 365 END,
+           CASE WHEN @Basis = 0 THEN ISNULL(O.Sal1, 0) ELSE ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0) END
+    FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
+    WHERE P.idLeaveCause IS NULL AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
+    UPDATE P_PGift SET ActDay = CASE WHEN ActDay > 365 THEN 365 ELSE ActDay END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Gift3 = FixSalary * 2 * ActDay / 365 WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Gift3 = CASE WHEN @Max > 0 AND Gift3 > @Max THEN @Max ELSE Gift3 END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Gift3 = CASE WHEN @Round = 1 THEN ROUND(Gift3, -3) ELSE ROUND(Gift3, 0) END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET NTax = CASE WHEN Gift3 < @TaxFree THEN Gift3 ELSE @TaxFree END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Tax = ROUND((Gift3 - NTax) * 0.10, 0) WHERE Yeeaar = @Y
+    UPDATE P_PGift SET GiftPay = Gift3 - Tax WHERE Yeeaar = @Y
+END
+GO
+CREATE PROCEDURE P_DelGift @Y int, @M int
+AS
+DELETE FROM P_PGift WHERE Yeeaar = @Y AND Moonth = @M
+GO
+-- Severance for the month: one month's fixed pay per year of service (days of service from the hire date, or to @EndDate when @EndType = 1),
+-- for staff of employment type @EmpType (-1 = all).
+CREATE PROCEDURE P_BuyCostCalc @Y int, @M int, @EndType int, @EndDate int, @EmpType int
+AS
+BEGIN
+    DELETE FROM P_BuyCost WHERE Yeeaar = @Y AND Moonth = @M
+    INSERT INTO P_BuyCost (Yeeaar, Moonth, Pcode, ActDay, FixSalary, EndType)
+    SELECT @Y, @M, P.Pcode, ISNULL(P.TotalWork, 0) / 7.334 - ISNULL(P.totalBuyWork, 0), ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0), @EndType
+    FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
+    WHERE P.idLeaveCause IS NULL AND (@EmpType < 0 OR P.EmpType = @EmpType)
+      AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
+    UPDATE P_BuyCost SET CostAmount = ROUND(FixSalary * ActDay / 365, 0) WHERE Yeeaar = @Y AND Moonth = @M
+END
+GO
 CREATE PROCEDURE SaveImage @PCode int, @Photo image, @UpdateFlag bit
 AS
 BEGIN
