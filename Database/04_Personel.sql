@@ -51,6 +51,31 @@ SELECT O.Pcode, ISNULL(O.OrderNo, '') AS OrderNo, ISNULL(O.OrderDatestr, '') AS 
        CAST(O.CalcYear AS varchar(4)) + '/' + CAST(O.CalcMonth AS varchar(2)) AS MonthStr, O.OrderId
 FROM P_SalaryOrderLast O CROSS JOIN P_SalFix F LEFT JOIN P_Chart C ON C.DepId = O.DepId LEFT JOIN P_Base J ON J.idBase = O.idJobCode
 GO
+-- The order in force of each active person, with the short names frmAutoSalaryOrder copies into new drafts.
+CREATE VIEW p_vwAutoSalaryOrder_V1 AS
+SELECT O.Pcode AS pCode, O.CostCode, O.DepId, O.idJobCode, O.Sal1 AS s1, O.Sal2 AS s2, O.Sal3 AS s3, O.Sal4 AS s4, O.Sal5 AS s5, O.Sal6 AS s6, O.Sal7 AS s7, O.Sal8 AS s8, O.Sal9 AS s9, O.Sal10 AS s10, O.Sal11 AS s11, O.Sal12 AS s12, O.SalaryType, O.[Group] AS gp, O.Base AS bs, O.OrderDesc, O.AstGroupCode,
+       O.EmpLevel AS em, O.idOrderType, P.Fname, P.Lname, P.EmpType, P.InsurType
+FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode
+WHERE P.idLeaveCause IS NULL AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = O.Pcode)
+GO
+-- Jobs (P_Base type 4) with their grade (type 7), in frmDefineJob's column order.
+CREATE VIEW Prs_vuDefinejob AS
+SELECT J.BaseCode, J.BaseDesc, G.BaseDesc AS GradName, J.idGradCode AS GradCode, J.Expyear, J.Groupcode AS GroupCode, J.Descr, J.idBase
+FROM P_Base J LEFT JOIN P_Base G ON G.idBase = J.idGradCode AND G.BaseType = 7
+WHERE J.BaseType = 4
+GO
+-- Staff whose last rank date (rtbDate, a day number) is at least @Months whole months before @Date; OverMonthNow is that count.
+CREATE FUNCTION P_fnRtbCheck (@Date int, @Months int)
+RETURNS TABLE
+AS
+RETURN (SELECT 0 AS IsSelected, Pcode, Fname, Lname, ISNULL(rtbOverMonth, 0) AS ExpLevel, dbo.NtoD(rtbDate) AS RtbDate, ISNULL(rtbOverMonth, 0) AS OverMonthSaved,
+               (CAST(SUBSTRING(dbo.NtoD(@Date), 1, 4) AS int) - CAST(SUBSTRING(dbo.NtoD(rtbDate), 1, 4) AS int)) * 12
+               + CAST(SUBSTRING(dbo.NtoD(@Date), 6, 2) AS int) - CAST(SUBSTRING(dbo.NtoD(rtbDate), 6, 2) AS int) AS OverMonthNow
+        FROM P_Personel
+        WHERE idLeaveCause IS NULL AND rtbDate > 0
+          AND (CAST(SUBSTRING(dbo.NtoD(@Date), 1, 4) AS int) - CAST(SUBSTRING(dbo.NtoD(rtbDate), 1, 4) AS int)) * 12
+              + CAST(SUBSTRING(dbo.NtoD(@Date), 6, 2) AS int) - CAST(SUBSTRING(dbo.NtoD(rtbDate), 6, 2) AS int) >= @Months)
+GO
 -- Orders with back pay (AutoDelay) whose calculation month is this month or later.
 CREATE FUNCTION P_salaryorderdelay (@Y int, @M int)
 RETURNS TABLE
