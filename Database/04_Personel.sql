@@ -15,6 +15,37 @@ CREATE TABLE P_ActionSql (Yeeaar nvarchar(200) NULL, Moonth nvarchar(200) NULL, 
 GO
 CREATE TABLE P_ActionLoad (c1 nvarchar(100) NULL, c2 nvarchar(100) NULL, c3 nvarchar(100) NULL, c4 nvarchar(100) NULL, c5 nvarchar(100) NULL, c6 nvarchar(100) NULL, c7 nvarchar(100) NULL, c8 nvarchar(100) NULL, c9 nvarchar(100) NULL, c10 nvarchar(100) NULL, c11 nvarchar(100) NULL, c12 nvarchar(100) NULL, c13 nvarchar(100) NULL, c14 nvarchar(100) NULL, c15 nvarchar(100) NULL, c16 nvarchar(100) NULL, c17 nvarchar(100) NULL, c18 nvarchar(100) NULL, c19 nvarchar(100) NULL, c20 nvarchar(100) NULL, c21 nvarchar(100) NULL, c22 nvarchar(100) NULL, c23 nvarchar(100) NULL, c24 nvarchar(100) NULL, c25 nvarchar(100) NULL, c26 nvarchar(100) NULL, c27 nvarchar(100) NULL, c28 nvarchar(100) NULL, c29 nvarchar(100) NULL, c30 nvarchar(100) NULL, c31 nvarchar(100) NULL, c32 nvarchar(100) NULL, c33 nvarchar(100) NULL, c34 nvarchar(100) NULL, c35 nvarchar(100) NULL, c36 nvarchar(100) NULL, c37 nvarchar(100) NULL, c38 nvarchar(100) NULL, c39 nvarchar(100) NULL, c40 nvarchar(100) NULL)
 GO
+-- Shift plan per person and day (frmShiftManage).
+CREATE TABLE P_ActionShifts (PCode int NOT NULL, DepId int NULL, DepName nvarchar(200) NULL, idBase int NULL, InvCode int NULL, InvName nvarchar(100) NULL,
+    ActionDate int NOT NULL, ActionDateStr nvarchar(10) NULL, ShiftTemp int NULL, ShiftDesc nvarchar(200) NULL, MinVal nvarchar(20) NULL, MaxVal nvarchar(20) NULL,
+    PRIMARY KEY (PCode, ActionDate))
+GO
+-- Each day from @FDate to @TDate for the active staff of the branches in @Invs (their order's cost code is the branch's detail account):
+-- the stored shift of that day, else the person's usual shift (P_Personel.ShiftTemp), with its P_Base type-21 bounds.
+CREATE PROCEDURE P_SpActionShift @Invs nvarchar(4000), @FDate int, @TDate int, @User int
+AS
+BEGIN
+    DECLARE @d int
+    CREATE TABLE #Days (ActionDate int)
+    SET @d = @FDate
+    WHILE @d <= @TDate
+    BEGIN
+        INSERT INTO #Days (ActionDate) VALUES (@d)
+        SET @d = @d + 1
+    END
+    SELECT P.Pcode AS PCode, P.Fname + ' ' + P.Lname AS PName, O.DepId, C.DepDesc AS DepName, B.idBase, I.InvCode, I.InvName, D.ActionDate,
+           dbo.NtoD(D.ActionDate) AS ActionDateStr, ISNULL(S.ShiftTemp, P.ShiftTemp) AS ShiftTemp, B.BaseDesc AS ShiftDesc, B.MinVal, B.Maxval AS MaxVal
+    FROM P_Personel P
+    JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
+    JOIN Inventory I ON I.DetailCode = O.CostCode
+    CROSS JOIN #Days D
+    LEFT JOIN P_ActionShifts S ON S.PCode = P.Pcode AND S.ActionDate = D.ActionDate
+    LEFT JOIN P_Chart C ON C.DepId = O.DepId
+    LEFT JOIN P_Base B ON B.BaseType = 21 AND B.BaseCode = ISNULL(S.ShiftTemp, P.ShiftTemp)
+    WHERE P.idLeaveCause IS NULL AND ',' + REPLACE(@Invs, ' ', '') + ',' LIKE '%,' + CAST(I.InvCode AS nvarchar(10)) + ',%'
+    ORDER BY I.InvCode, P.Pcode, D.ActionDate
+END
+GO
 CREATE TABLE P_IncOrder (IncRate float NULL, IncAmount float NULL, MinDaySalary float NULL, Yeeaar int NULL, ActDate int NULL, OrderDate int NULL)
 GO
 -- The month whose work is entered now: the one after the last calculated month.
