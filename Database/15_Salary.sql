@@ -183,6 +183,17 @@ GO
 CREATE VIEW prs_grFish AS
 SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
 GO
+-- Order print (frmSalaryOrder): final orders (QR9_003) and drafts (QR90_03) with the person, unit, job, post and order type.
+CREATE VIEW QR9_003 AS
+SELECT O.*, P.Fname, P.Lname, P.Pname, P.NationalID, P.IdNo, P.EmployDatestr, C.DepDesc, J.BaseDesc AS JobDesc, T.BaseDesc AS PostDesc, K.BaseDesc AS OrderTypeDesc
+FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode LEFT JOIN P_Chart C ON C.DepId = O.DepId
+LEFT JOIN P_Base J ON J.idBase = O.idJobCode LEFT JOIN P_Base T ON T.idBase = O.idPost LEFT JOIN P_Base K ON K.idBase = O.idOrderType
+GO
+CREATE VIEW QR90_03 AS
+SELECT O.*, P.Fname, P.Lname, P.Pname, P.NationalID, P.IdNo, P.EmployDatestr, C.DepDesc, J.BaseDesc AS JobDesc, T.BaseDesc AS PostDesc, K.BaseDesc AS OrderTypeDesc
+FROM P_PreSalaryOrder O JOIN P_Personel P ON O.Pcode = P.Pcode LEFT JOIN P_Chart C ON C.DepId = O.DepId
+LEFT JOIN P_Base J ON J.idBase = O.idJobCode LEFT JOIN P_Base T ON T.idBase = O.idPost LEFT JOIN P_Base K ON K.idBase = O.idOrderType
+GO
 -- The month to calculate: the one after P_CalcMonth; the year is NULL while it has no work records.
 CREATE VIEW PF40_V1 AS
 SELECT CASE WHEN EXISTS (SELECT 1 FROM P_Action A WHERE A.Yeeaar = N.Y AND A.Moonth = N.M) THEN N.Y END AS yeeaar, N.M AS mnth
