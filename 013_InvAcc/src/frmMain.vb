@@ -177,7 +177,12 @@ Public Class frmMain
 8|انواع حكم|Salary|Salary.frmBases|PP_Public.BaseKind=2
 8|شناسايي مشاغل|Salary|Salary.frmBases|PP_Public.BaseKind=4
 8|بانكها|Salary|Salary.frmBases|PP_Public.BaseKind=9
-8|انواع مدارك تحصيلي|Salary|Salary.frmBases|PP_Public.BaseKind=14
+8|شناسايي واحدها|Salary|Salary.frmBases|PP_Public.BaseKind=1
+8|علل انفصال|Salary|Salary.frmBases|PP_Public.BaseKind=3
+8|شناسايي مراكز هزينه|Salary|Salary.frmBases|PP_Public.BaseKind=5
+8|وضعيت نظام وظيفه|Salary|Salary.frmBases|PP_Public.BaseKind=6
+8|انواع مدارك تحصيلي|Salary|Salary.frmBases|PP_Public.BaseKind=7
+8|رده استخدامي|Salary|Salary.frmBases|PP_Public.BaseKind=14
 8|رشته هاى تحصيلى|Salary|Salary.frmBases|PP_Public.BaseKind=15
 8|مسير سرويس|Salary|Salary.frmBases|PP_Public.BaseKind=16
 8|شيفت|Salary|Salary.frmBases|PP_Public.BaseKind=21
@@ -226,6 +231,9 @@ Public Class frmMain
 8|ديسك بانك ملي|Salary|Salary.frmMakeBankDisk|outcal(1,1)
 8|ديسك بانك تجارت|Salary|Salary.frmMakeBankDisk|outcal(1,2)
 8|ديسك بانك ملت|Salary|Salary.frmMakeBankDisk|outcal(1,3)
+8|ديسك بانك ملي - اقلام غيرمستمر|Salary|Salary.frmMakeBankDisk|outcal(2,1)
+8|ديسك بانك تجارت - اقلام غيرمستمر|Salary|Salary.frmMakeBankDisk|outcal(2,2)
+8|ديسك بانك ملت - اقلام غيرمستمر|Salary|Salary.frmMakeBankDisk|outcal(2,3)
 8|ساخت دیسک مالیات|Salary|Salary.frmMakeMaliatDisk|
 8|جدول تسهيم اسناد|Salary|Salary.frmDocTashim|
 8|جستجوي كد پرسنلي|Salary|Salary.PcodeHelp|
