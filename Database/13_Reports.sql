@@ -130,10 +130,10 @@ AS
 SELECT CAST(CASE WHEN F.id IS NULL THEN 0 ELSE 1 END AS bit) AS Filter, F.fieldName, F.persianName, T.Description AS TypeDsc,
        F.sequence, F.comboSql, CASE F.orderType WHEN 1 THEN N'صعودی' WHEN 2 THEN N'نزولی' ELSE N'' END AS OrderTypeDsc, F.orderNo,
        O.operatorDesc AS DefaultOperatorDsc, F.defaultValue, F.preconditionFlag, F.defaultOperatorId, F.fieldClass, F.typeId,
-       F.orderType AS numOrderType, ISNULL(N.translated, 0) AS translated, CAST(0 AS smallint) AS perNameChange, F.DynamicName,
+       F.orderType AS numOrderType, N.translated, CAST(0 AS smallint) AS perNameChange, F.DynamicName,
        F.searchFieldType, R.reportId AS ReportID, R.reportName, R.Status, R.path AS Path, R.fileName AS FileName, R.viewClass,
        R.suppDetail, R.condition, R.SpecialViewForm, R.viewName, R.viewAlias,
-       CAST(SUBSTRING(CAST(R.reportId AS varchar(10)), 2, 2) AS int) AS syscode, R.indivFlag, R.Description AS RepDesc, G.groupId AS GroupId
+       CAST(SUBSTRING(CAST(R.reportId AS varchar(10)), 2, 2) AS smallint) AS syscode, R.indivFlag, R.Description AS RepDesc, G.groupId AS GroupId
 FROM Z_Report R
 LEFT JOIN Z_ReportField F ON F.reportId = R.reportId
 LEFT JOIN Z_ReportOperator O ON O.operatorID = F.defaultOperatorId AND O.typeID = F.typeId
@@ -157,28 +157,25 @@ FROM Z_ReportInGroup G
 JOIN Z_Report R ON R.reportId = G.reportId
 JOIN Z_ReportGroup RG ON RG.groupId = G.groupId
 GO
--- The columns (or the parameters) of a view, function or procedure, as rows of the design grid: fields the
--- report already has keep their settings, the others take the dictionary caption and type.
+-- The columns (or the parameters) of a view, function or procedure that the report does not have yet, as rows
+-- the design grid appends, with the dictionary caption and type (translated is NULL for a word not in it).
 CREATE PROCEDURE dbo.Z_spReportFieldRet
     @ViewName nvarchar(400), @ReportId int
 AS
 BEGIN
-    SELECT CAST(CASE WHEN F.id IS NULL THEN 0 ELSE 1 END AS bit) AS Filter, C.fieldName,
-           ISNULL(F.persianName, N.persianName) AS persianName, T.Description AS TypeDsc, ISNULL(F.sequence, C.Ord) AS sequence,
-           F.comboSql, CASE F.orderType WHEN 1 THEN N'صعودی' WHEN 2 THEN N'نزولی' ELSE N'' END AS OrderTypeDsc, F.orderNo,
-           O.operatorDesc AS DefaultOperatorDsc, F.defaultValue, ISNULL(F.preconditionFlag, 0) AS preconditionFlag,
-           F.defaultOperatorId, ISNULL(F.fieldClass, C.FieldClass) AS fieldClass, ISNULL(F.typeId, N.typeId) AS typeId,
-           ISNULL(F.orderType, 0) AS numOrderType, ISNULL(N.translated, 0) AS translated, CAST(0 AS smallint) AS perNameChange,
-           F.DynamicName, F.searchFieldType
+    SELECT CAST(0 AS bit) AS Filter, C.fieldName, N.persianName, T.Description AS TypeDsc, C.Ord AS sequence,
+           CAST(NULL AS nvarchar(1000)) AS comboSql, N'' AS OrderTypeDsc, CAST(NULL AS smallint) AS orderNo,
+           CAST(NULL AS nvarchar(50)) AS DefaultOperatorDsc, CAST(NULL AS nvarchar(200)) AS defaultValue, CAST(0 AS bit) AS preconditionFlag,
+           CAST(NULL AS smallint) AS defaultOperatorId, C.FieldClass AS fieldClass, N.typeId, CAST(0 AS smallint) AS numOrderType,
+           N.translated, CAST(0 AS smallint) AS perNameChange, CAST(NULL AS nvarchar(200)) AS DynamicName, CAST(NULL AS smallint) AS searchFieldType
     FROM (SELECT COLUMN_NAME AS fieldName, ORDINAL_POSITION AS Ord, 1 AS FieldClass FROM INFORMATION_SCHEMA.COLUMNS
           WHERE TABLE_NAME = REPLACE(@ViewName, 'dbo.', '')
           UNION ALL
           SELECT PARAMETER_NAME, ORDINAL_POSITION, 2 FROM INFORMATION_SCHEMA.PARAMETERS
           WHERE SPECIFIC_NAME = REPLACE(@ViewName, 'dbo.', '') AND PARAMETER_NAME <> '') C
-    LEFT JOIN Z_ReportField F ON F.reportId = @ReportId AND F.fieldName = C.fieldName
     LEFT JOIN Z_ReportFieldName N ON N.fieldName = REPLACE(C.fieldName, '@', '')
-    LEFT JOIN Z_ReportDataType T ON T.typeId = ISNULL(F.typeId, N.typeId)
-    LEFT JOIN Z_ReportOperator O ON O.operatorID = F.defaultOperatorId AND O.typeID = F.typeId
+    LEFT JOIN Z_ReportDataType T ON T.typeId = N.typeId
+    WHERE NOT EXISTS (SELECT 1 FROM Z_ReportField F WHERE F.reportId = @ReportId AND F.fieldName = C.fieldName)
     ORDER BY C.FieldClass DESC, C.Ord
 END
 GO
