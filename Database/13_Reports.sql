@@ -357,3 +357,6 @@ INSERT INTO GoodCategory (CatCode, CatName, CatType) SELECT 1, N'مواد اول
 INSERT INTO Good (GoodCode, GoodName, CatCode, CountUnit) SELECT N'1001', N'پيچ فولادي', 1, N'عدد' WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = N'1001')
 INSERT INTO Good (GoodCode, GoodName, CatCode, CountUnit) SELECT N'1002', N'مهره فولادي', 1, N'عدد' WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = N'1002')
 GO
+-- The year before, so the active-year choice (frmFinancYearSelect) has two years to offer.
+INSERT INTO A_FinancYearInf (FinancYear, StartDate, EndDate, FinancRow, closeFlag) SELECT N'1404', 19725, 20089, 1404, 0 WHERE NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = N'1404')
+GO
