@@ -719,7 +719,7 @@ namespace DevExpress.XtraGrid.Views.Base
         internal void EnsureSummaries()
         {
             EnsureRows();
-            if (!sumDirty || summing) return;
+            if (!sumDirty || summing || list == null) return;
             summing = true;
             try
             {
