@@ -142,9 +142,9 @@ Partial Friend Class frmDataView
                     " LEFT OUTER JOIN dbo.G_GoodBatch GB ON GV.BatchYear = GB.FinancYear AND GV.GoodCode = GB.GoodCode AND GV.BatchNo = GB.batchNo" & _
                     " INNER JOIN dbo.GoodV G ON GV.GoodCode = G.GoodCode"
                 If RadSelDocType.SelectedIndex = 0 Then
-                    Cluase = " Where " + _LCluase + " And GV.RDDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + " GV.RDDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
                 Else
-                    Cluase = " Where " + _LCluase + " And  GV.RDNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + "  GV.RDNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
                 End If
 
                 _LOrder = " GV.FinancYear,GV.RDNo,GV.IdRD,GV.ItemRow"
@@ -175,9 +175,9 @@ Partial Friend Class frmDataView
               " LEFT OUTER JOIN dbo.G_GoodBatch GB ON GV.BatchYear = GB.FinancYear AND GV.GoodCode = GB.GoodCode AND GV.BatchNo = GB.batchNo" & _
               " INNER JOIN dbo.GoodV G ON GV.GoodCode = G.GoodCode"
                 If RadSelDocType.SelectedIndex = 0 Then
-                    Cluase = " Where " + _LCluase + " And GV.BaseDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + " GV.BaseDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
                 Else
-                    Cluase = " Where " + _LCluase + " And  GV.RDBaseNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + "  GV.RDBaseNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
                 End If
                 _LOrder = " GV.FinancYear,GV.RDBaseNo,GV.idGRDB,GV.ItemRow"
 
@@ -207,9 +207,9 @@ Partial Friend Class frmDataView
                          "FROM dbo.Fact  F INNER JOIN dbo.FactType FT ON F.TypeNo = FT.TypeNo INNER JOIN dbo.FactItem1 FI ON F.TypeNo = FI.TypeNo AND F.FinancYear = FI.FinancYear AND F.FactNo = FI.FactNo LEFT OUTER  JOIN dbo.FactItem2 FI2 ON F.TypeNo = FI2.TypeNo AND F.FinancYear = FI2.FinancYear AND F.FactNo = FI2.FactNo INNER JOIN dbo.GoodRecDlvV GV ON FI.RD_UID = GV.RD_UID INNER  JOIN dbo.Inventory I ON GV.InvCode = I.InvCode LEFT OUTER JOIN dbo.TypeGroups TG ON F.TGCode = TG.TGCode LEFT OUTER JOIN dbo.A_DetailAccIdent D1 ON F.DetailCode1 = D1.DetailAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D2 ON F.DetailCode2 = D2.DetailAccCode " & _
                          " LEFT OUTER JOIN dbo.G_GoodBatch GB ON GV.BatchYear = GB.FinancYear AND GV.GoodCode = GB.GoodCode AND GV.BatchNo = GB.batchNo INNER JOIN dbo.GoodV G ON GV.GoodCode = G.GoodCode"
                 If RadSelDocType.SelectedIndex = 0 Then
-                    Cluase = " Where " + _LCluase + " And F.FactDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + " F.FactDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
                 Else
-                    Cluase = " Where " + _LCluase + " And  F.FactNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + "  F.FactNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
                 End If
                 _LOrder = " F.FinancYear,F.FactNo,F.idFact,FI.FactRowId"
 
@@ -247,9 +247,9 @@ Partial Friend Class frmDataView
                                       From rcp_grPayCheqLastStatus(" & DateConvert.DtoN(TxtTdate.Text).ToString() & ") R"
 
                 If RadSelDocType.SelectedIndex = 0 Then
-                    Cluase = " Where " + _LCluase + " And R.StatusDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + " R.StatusDate BetWeen " & DateConvert.DtoN(TxtFdate.Text).ToString() & " And " & DateConvert.DtoN(TxtTdate.Text).ToString()
                 Else
-                    Cluase = " Where " + _LCluase + " And  R.ReceiveNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
+                    Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + "  R.ReceiveNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
                 End If
                 Cluase &= " And R.StatusCode " & CmbAct.Text & CmbOtherClause.SelectedValue.ToString()
 
