@@ -68,14 +68,14 @@ Public Class frmMain
 3|گزارش قيمت تمام شده استاندارد|InvAcc|InvAcc.frmStandardFeeRep|
 3|وضعيت كالا|InvAcc|InvAcc.frmGoodStock|
 3|مرور اسناد|InvAcc|InvAcc.frmDataView|OutCall(0,False)
-3|مرور رسيدها|InvAcc|InvAcc.frmDataView|OutCall(1,False)
-3|مرور حواله ها|InvAcc|InvAcc.frmDataView|OutCall(2,False)
+3|مرور رسيدها|InvAcc|InvAcc.frmDataView|OutCall(1,False,False,,,GV.RDType = 1)
+3|مرور حواله ها|InvAcc|InvAcc.frmDataView|OutCall(2,False,False,,,GV.RDType = 2)
 3|مرور مبناها|InvAcc|InvAcc.frmDataView|OutCall(3,False)
 3|مرور فاكتورها|InvAcc|InvAcc.frmDataView|OutCall(4,False)
 3|مرور تغيير وضعيتها|InvAcc|InvAcc.frmDataView|OutCall(5,False)
 3|انتقال اطلاعات خرید و فروش|InvAcc|InvAcc.frmMakeMaliatKSDisk|
 3|انتخاب سال مالي فعال سيستم|InvAcc|InvAcc.frmFinancYearSelect|
-3|انتخاب نوع چاپ|InvAcc|InvAcc.frmChangeCurDate|
+3|تغيير تاريخ جاري|InvAcc|InvAcc.frmChangeCurDate|
 3|تبديل تاريخ|InvAcc|InvAcc.frmDateConvertor|
 5|تولید کد کالا براساس ویژگی ها|Inv|Inv.FrmGoodGen|
 5|انتخاب حساب|Inv|Inv.frmAccSrch|
