@@ -58,25 +58,25 @@ FROM Z_Usersys us LEFT JOIN Z_UserType t ON t.SysCode = us.SysCode AND t.UserTyp
 GO
 IF OBJECT_ID('P_ActionSetup') IS NULL
 CREATE TABLE P_ActionSetup (
-    IsYMinText bit NOT NULL DEFAULT 0, HourORMinute smallint NULL, Header smallint NULL, RecordLen int NULL, Delemiter nvarchar(5) NULL,
-    f1L int NULL, f2L int NULL, f3L int NULL, f4L int NULL, f5L int NULL, f6L int NULL, f7L int NULL, f8L int NULL, f9L int NULL, f10L int NULL,
-    f11L int NULL, f12L int NULL, f13L int NULL, f14L int NULL, f15L int NULL, f16L int NULL, f17L int NULL, f18L int NULL, f19L int NULL, f20L int NULL,
-    f21L int NULL, f22L int NULL, f23L int NULL, f24L int NULL, f25L int NULL, f26L int NULL, f27L int NULL, f28L int NULL, f29L int NULL, f30L int NULL,
-    f31L int NULL, f32L int NULL, f33L int NULL, f34L int NULL, f35L int NULL, f36L int NULL, f37L int NULL, f38L int NULL, f39L int NULL, f40L int NULL
+    IsYMinText bit NOT NULL DEFAULT 0, HourORMinute smallint NOT NULL DEFAULT 0, Header smallint NOT NULL DEFAULT 0, RecordLen int NOT NULL DEFAULT 0, Delemiter nvarchar(5) NOT NULL DEFAULT '',
+    f1L int NOT NULL DEFAULT 0, f2L int NOT NULL DEFAULT 0, f3L int NOT NULL DEFAULT 0, f4L int NOT NULL DEFAULT 0, f5L int NOT NULL DEFAULT 0, f6L int NOT NULL DEFAULT 0, f7L int NOT NULL DEFAULT 0, f8L int NOT NULL DEFAULT 0, f9L int NOT NULL DEFAULT 0, f10L int NOT NULL DEFAULT 0,
+    f11L int NOT NULL DEFAULT 0, f12L int NOT NULL DEFAULT 0, f13L int NOT NULL DEFAULT 0, f14L int NOT NULL DEFAULT 0, f15L int NOT NULL DEFAULT 0, f16L int NOT NULL DEFAULT 0, f17L int NOT NULL DEFAULT 0, f18L int NOT NULL DEFAULT 0, f19L int NOT NULL DEFAULT 0, f20L int NOT NULL DEFAULT 0,
+    f21L int NOT NULL DEFAULT 0, f22L int NOT NULL DEFAULT 0, f23L int NOT NULL DEFAULT 0, f24L int NOT NULL DEFAULT 0, f25L int NOT NULL DEFAULT 0, f26L int NOT NULL DEFAULT 0, f27L int NOT NULL DEFAULT 0, f28L int NOT NULL DEFAULT 0, f29L int NOT NULL DEFAULT 0, f30L int NOT NULL DEFAULT 0,
+    f31L int NOT NULL DEFAULT 0, f32L int NOT NULL DEFAULT 0, f33L int NOT NULL DEFAULT 0, f34L int NOT NULL DEFAULT 0, f35L int NOT NULL DEFAULT 0, f36L int NOT NULL DEFAULT 0, f37L int NOT NULL DEFAULT 0, f38L int NOT NULL DEFAULT 0, f39L int NOT NULL DEFAULT 0, f40L int NOT NULL DEFAULT 0
 )
 GO
 IF OBJECT_ID('P_ActionSql') IS NULL
 CREATE TABLE P_ActionSql (
-    Yeeaar nvarchar(200) NULL, Moonth nvarchar(200) NULL, Pcode nvarchar(200) NULL, Night nvarchar(200) NULL, DefWork nvarchar(200) NULL,
-    VacWiths nvarchar(200) NULL, VacNons nvarchar(200) NULL, Absence nvarchar(200) NULL, Friday nvarchar(200) NULL, Disease nvarchar(200) NULL,
-    Trafic nvarchar(200) NULL, Lunch nvarchar(200) NULL, DefLunch nvarchar(200) NULL, Mision nvarchar(200) NULL, PrePay nvarchar(200) NULL,
-    Shift nvarchar(200) NULL, Seek nvarchar(200) NULL, IsCalc nvarchar(200) NULL, OverHoliday nvarchar(200) NULL, ShiftTime nvarchar(200) NULL,
-    NCOther1 nvarchar(200) NULL, NCOther2 nvarchar(200) NULL, NCOther3 nvarchar(200) NULL, DefWash nvarchar(200) NULL
+    Yeeaar nvarchar(200) NOT NULL DEFAULT '', Moonth nvarchar(200) NOT NULL DEFAULT '', Pcode nvarchar(200) NOT NULL DEFAULT '', [Work] nvarchar(200) NOT NULL DEFAULT '', [Over] nvarchar(200) NOT NULL DEFAULT '', Night nvarchar(200) NOT NULL DEFAULT '', DefWork nvarchar(200) NOT NULL DEFAULT '',
+    VacWiths nvarchar(200) NOT NULL DEFAULT '', VacNons nvarchar(200) NOT NULL DEFAULT '', Absence nvarchar(200) NOT NULL DEFAULT '', Friday nvarchar(200) NOT NULL DEFAULT '', Disease nvarchar(200) NOT NULL DEFAULT '',
+    Trafic nvarchar(200) NOT NULL DEFAULT '', Lunch nvarchar(200) NOT NULL DEFAULT '', DefLunch nvarchar(200) NOT NULL DEFAULT '', Mision nvarchar(200) NOT NULL DEFAULT '', PrePay nvarchar(200) NOT NULL DEFAULT '',
+    Shift nvarchar(200) NOT NULL DEFAULT '', Seek nvarchar(200) NOT NULL DEFAULT '', IsCalc nvarchar(200) NOT NULL DEFAULT '', OverHoliday nvarchar(200) NOT NULL DEFAULT '', ShiftTime nvarchar(200) NOT NULL DEFAULT '',
+    NCOther1 nvarchar(200) NOT NULL DEFAULT '', NCOther2 nvarchar(200) NOT NULL DEFAULT '', NCOther3 nvarchar(200) NOT NULL DEFAULT '', DefWash nvarchar(200) NOT NULL DEFAULT ''
 )
 GO
 INSERT INTO P_ActionSetup (IsYMinText) SELECT 0 WHERE NOT EXISTS (SELECT * FROM P_ActionSetup)
 GO
-INSERT INTO P_ActionSql (Yeeaar) SELECT NULL WHERE NOT EXISTS (SELECT * FROM P_ActionSql)
+INSERT INTO P_ActionSql (Yeeaar) SELECT '' WHERE NOT EXISTS (SELECT * FROM P_ActionSql)
 GO
 IF OBJECT_ID('P_SalSetup') IS NULL
 CREATE TABLE P_SalSetup (
@@ -175,4 +175,11 @@ GO
 IF COL_LENGTH('GoodCredit', 'gcount') IS NULL ALTER TABLE GoodCredit ADD gcount float NULL
 GO
 IF COL_LENGTH('BGoodCredit', 'gcount') IS NULL ALTER TABLE BGoodCredit ADD gcount float NULL
+GO
+-- frmConfig shows every system constant: the company row starts with zeros and empty texts where it has none.
+UPDATE Z_Config SET TaxAst = ISNULL(TaxAst, 0), MaxSaleAward = ISNULL(MaxSaleAward, 0), MaxCreditCheq = ISNULL(MaxCreditCheq, 0), ShareDays = ISNULL(ShareDays, 0),
+    SharePer = ISNULL(SharePer, 0), BuyShareDays = ISNULL(BuyShareDays, 0), BuySharePer = ISNULL(BuySharePer, 0), BarghashtDays = ISNULL(BarghashtDays, 0),
+    BarghashtPer = ISNULL(BarghashtPer, 0), ChkStockDarkhast = ISNULL(ChkStockDarkhast, 0), Runningtimer = ISNULL(Runningtimer, ''), LastStatusFilterPay = ISNULL(LastStatusFilterPay, ''),
+    LastStatusFilterRec = ISNULL(LastStatusFilterRec, ''), StartTime = ISNULL(StartTime, ''), EndTime = ISNULL(EndTime, ''), Lictablet = ISNULL(Lictablet, ''),
+    Chklictablet = ISNULL(Chklictablet, 0), MaxReqActDays = ISNULL(MaxReqActDays, 0), MyDocChap = ISNULL(MyDocChap, '')
 GO

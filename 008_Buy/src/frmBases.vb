@@ -50,7 +50,7 @@ Friend Class frmBases
         ' Access rights are read again on every activation, not only on the first one.
         Me.UserAcR = JMPUB.UserAccess.AccessRight(CShort(Pub1.MyUserCode), Pub1.objConnect.SystemCode, Pub1.MySubSystemDevCode)
         If Me.FirstFloaded Then
-            Me.dtcBaseSource.Sort = "[BaseCode]"
+            Me.dtcBaseSource.Sort = "BaseCode"
             If Me.dtcBaseSource.Count > 0 Then
                 Me.dtcBaseSource.MoveLast()
                 ' The count is set once here; after that, only deletes change it.

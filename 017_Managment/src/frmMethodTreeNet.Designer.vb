@@ -181,6 +181,7 @@ Partial Class frmMethodTreeNet
         'nodeImages
         '
         Me.nodeImages.ImageStream = CType(resources.GetObject("nodeImages.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        For ImgNo As Integer = 1 To 13 - Me.nodeImages.Images.Count : Me.nodeImages.Images.Add(New System.Drawing.Bitmap(16, 16)) : Next
         Me.nodeImages.TransparentColor = System.Drawing.Color.Transparent
         Me.nodeImages.Images.SetKeyName(0, "16x16-letter-Non-alphabet-icon .png")
         Me.nodeImages.Images.SetKeyName(1, "16x16-letter-u-alphabet-icon.png")
