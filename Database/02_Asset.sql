@@ -67,7 +67,7 @@ GO
 -- The asset grid's columns in order.
 CREATE TABLE As_DataGridViewList (
     ID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    sortno int NOT NULL, filedName nvarchar(50) NOT NULL, title nvarchar(100) NOT NULL, width int NOT NULL DEFAULT 80, visible bit NOT NULL DEFAULT 1
+    sortno int NOT NULL, filedName nvarchar(50) NOT NULL, title nvarchar(100) NOT NULL, width int NOT NULL DEFAULT 80, visible bit NOT NULL DEFAULT 1, calcsum bit NOT NULL DEFAULT 0
 )
 GO
 CREATE TABLE As_Unit (

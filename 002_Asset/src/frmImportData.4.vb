@@ -87,7 +87,7 @@ Partial Public Class frmImportData
         CType(Me.CMbValidation.Edit, DevExpress.XtraEditors.Repository.RepositoryItemComboBox).Items.Add("اعتبار سنجی در سطح خرید")
         ' The form opens at level 3.
         Me.CMbValidation.EditValue = "اعتبار سنجی در سطح محاسبه استهلاک"
-        GridDataRefresh(Tmp)
+        If Tmp IsNot Nothing Then GridDataRefresh(Tmp)
     End Sub
     '****************************************************************************
     Private Sub EqGrid_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles EqGrid.RowStyle
