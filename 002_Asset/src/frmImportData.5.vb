@@ -178,7 +178,7 @@ ErrPart1:
         Me.Cursor = Cursors.WaitCursor
 
         For rowno = 0 To EqGrid.SelectedRowsCount - 1
-            check = EqGrid.GetRowCellValue(rowno, EqGrid.Columns("Selected")) = True
+            check = EqGrid.GetRowCellValue(EqGrid.GetSelectedRows()(rowno), EqGrid.Columns("Selected")) = True
             If check = True Then
                 selectedRow = EqGrid.GetSelectedRows()(rowno)
                 mc = EqGrid.GetRowCellValue(selectedRow, EqGrid.Columns("mc"))
@@ -215,8 +215,8 @@ ErrPart1:
 
                 ' check_dt has at least one row here because the loop above exits only then.
                 Dim goodcode As Integer = Convert.ToInt32(check_dt.Rows(0).Item("goodcode").ToString)
-                EqGrid.SetRowCellValue(rowno, EqGrid.Columns("gbbh"), goodcode)
-                EqGrid.SetRowCellValue(rowno, EqGrid.Columns("mc"), Trim(mc))
+                EqGrid.SetRowCellValue(selectedRow, EqGrid.Columns("gbbh"), goodcode)
+                EqGrid.SetRowCellValue(selectedRow, EqGrid.Columns("mc"), Trim(mc))
             End If
         Next
 

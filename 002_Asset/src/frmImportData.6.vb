@@ -53,7 +53,7 @@ Partial Public Class frmImportData
                 If CStr(Trim(GetValue(i, "zcyz"))) = "" Or (Not Tools.IsInt(GetValue(i, "zcyz"))) Then msgerr = msgerr & "هزينه دارايي صحیح وارد گردد" + vbCrLf
                 If Trim(GetValue(i, "ljzj")) = "" Or Not Tools.IsInt(GetValue(i, "ljzj")) Then msgerr = msgerr & "استهلاک انباشته صحیح وارد گردد" + vbCrLf
                 If Trim(GetValue(i, "zcjz")) = "" Or Not Tools.IsInt(GetValue(i, "zcjz")) Or Val(GetValue(i, "zcjz")) = 0 Then msgerr = msgerr & "قيمت تمام شده دارايي صحیح وارد گردد" + vbCrLf
-                If (Trim(GetValue(i, "jczl").ToString) = "") Or (Val(GetValue(i, "jczl").ToString) = "0" AndAlso GetValue(i, "jczl").ToString = "روش نزولي") Then msgerr = msgerr & "نرخ استهلاک صحیح وارد گردد" + vbCrLf
+                If (Trim(GetValue(i, "jczl").ToString) = "") Or (Val(GetValue(i, "jczl").ToString) = "0" AndAlso GetValue(i, "zjff").ToString = "روش استهلاک نزولي") Then msgerr = msgerr & "نرخ استهلاک صحیح وارد گردد" + vbCrLf
                 If Trim(GetValue(i, "djrq")) = "" Or DateConvert.DtoN(GetValue(i, "djrq")) < 0 Then msgerr = msgerr & "تاريخ ثبت صحیح وارد گردد" + vbCrLf
                 ' The method must be one of CMBZJFF's items, so that combo has to be filled before
                 ' validation runs.
