@@ -562,7 +562,7 @@ tmpSave:
 
             ' The method must match one of these three texts exactly, including spacing and the
             ' Arabic letter forms.
-            If Trim(CStr(FlxDst(e.Row, Colzjff))) = "" Or (FlxDst(e.Row, Colzjff) <> "بدون استهلاک" AndAlso FlxDst(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso FlxDst(e.Row, Colzjff) <> "روش نزولي") Then e.ErrorText = "روش استهلاک از لیست انتخاب گردد"
+            If Trim(CStr(FlxDst(e.Row, Colzjff))) = "" Or (FlxDst(e.Row, Colzjff) <> "بدون استهلاک" AndAlso FlxDst(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso FlxDst(e.Row, Colzjff) <> "روش استهلاک نزولي") Then e.ErrorText = "روش استهلاک از لیست انتخاب گردد"
 
             ' Quantity must be a nonzero whole number, and unit price must be greater than zero.
             If Trim(CStr(FlxDst(e.Row, Colsl))) = "" Or Not IsInt(FlxDst(e.Row, Colsl)) Or FlxDst(e.Row, Colsl) = 0 Then e.ErrorText = "مقدار صحیح وارد گردد"
@@ -573,7 +573,7 @@ tmpSave:
             ' columns 18 and 19.
             If Trim(CStr(FlxDst(e.Row, Colzcjz))) = "" Or Not IsInt(FlxDst(e.Row, Colzcjz)) Or FlxDst(e.Row, Colzcjz) = 0 Then e.ErrorText = "قيمت تمام شده دارايي صحیح وارد گردد"
             ' A zero rate is accepted unless the method is the declining one.
-            If Trim(CStr(FlxDst(e.Row, Coljczl))) = "" Or Not IsInt(FlxDst(e.Row, Coljczl)) Or (FlxDst(e.Row, Coljczl) = 0 AndAlso (FlxDst(e.Row, Colzjff) = "روش نزولي")) Then e.ErrorText = "نرخ استهلاک صحیح وارد گردد"
+            If Trim(CStr(FlxDst(e.Row, Coljczl))) = "" Or Not IsInt(FlxDst(e.Row, Coljczl)) Or (FlxDst(e.Row, Coljczl) = 0 AndAlso (FlxDst(e.Row, Colzjff) = "روش استهلاک نزولي")) Then e.ErrorText = "نرخ استهلاک صحیح وارد گردد"
             If Trim(CStr(FlxDst(e.Row, Colnx))) = "" Or Not IsInt(FlxDst(e.Row, Colnx)) Or FlxDst(e.Row, Colnx) = 0 Then e.ErrorText = "عمر مفيد تخميني  صحیح وارد گردد"
             ' DtoN returning a negative number is taken as an unreadable registration date.
             If Trim(CStr(FlxDst(e.Row, Coldjrq))) = "" Or DateConvert.DtoN(FlxDst(e.Row, Coldjrq)) < 0 Then e.ErrorText = "تاريخ ثبت صحیح وارد گردد"

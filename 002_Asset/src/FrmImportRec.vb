@@ -745,7 +745,7 @@ LocalExit:
 
                 ' Fails when the method is empty or "بدون استهلاک". The two inequality tests are
                 ' always true once the equality holds, so any other non-empty method passes.
-                nonJczlDirect = Trim(.Item(e.Row, Colzjff)) = "" Or (.Item(e.Row, Colzjff) = "بدون استهلاک" AndAlso .Item(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso .Item(e.Row, Colzjff) <> "روش نزولي")
+                nonJczlDirect = Trim(.Item(e.Row, Colzjff)) = "" Or (.Item(e.Row, Colzjff) = "بدون استهلاک" AndAlso .Item(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso .Item(e.Row, Colzjff) <> "روش استهلاک نزولي")
                 If nonJczlDirect Then
                     e.ErrorText = "روش استهلاک از لیست انتخاب گردد"
                     GoTo SetErrorRow
@@ -759,7 +759,7 @@ LocalExit:
                 End If
 
                 ' jczl must be an integer, and non-zero when the method is "روش نزولي".
-                zcjzValue = Trim(.Item(e.Row, Coljczl)) = "" Or Not Tools.IsInt(.Item(e.Row, Coljczl)) Or (Val(.Item(e.Row, Coljczl)) = 0 AndAlso .Item(e.Row, Colzjff) = "روش نزولي")
+                zcjzValue = Trim(.Item(e.Row, Coljczl)) = "" Or Not Tools.IsInt(.Item(e.Row, Coljczl)) Or (Val(.Item(e.Row, Coljczl)) = 0 AndAlso .Item(e.Row, Colzjff) = "روش استهلاک نزولي")
                 If zcjzValue Then
                     e.ErrorText = "نرخ استهلاک صحیح وارد گردد"
                     GoTo SetErrorRow
