@@ -162,6 +162,7 @@ errHandle:
         If dsReturn.Tables(0).Rows.Count = 0 Then
 
             dsReturn = oper.GetDataSetBaseDefaultNO()
+            If dsReturn.Tables(0).Rows.Count > 0 Then Create_Bh = dsReturn.Tables(0).Rows(0).Item("firstNO").ToString
 
         Else
 

@@ -245,6 +245,7 @@ Public Class frmEquipmentInsert
 
         If ZCMax.Tables(0).Rows.Count = 0 Then
             Dim ZCDefault As DataSet = oper.GetDataSetBaseDefaultNO
+            If ZCDefault.Tables(0).Rows.Count > 0 Then Create_Bh = ZCDefault.Tables(0).Rows(0).Item("firstNO").ToString
         Else
             Create_Bh = ZCMax.Tables(0).Rows(0).Item("maxbh").ToString
         End If
