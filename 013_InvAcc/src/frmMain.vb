@@ -265,7 +265,12 @@ Public Class frmMain
 40|روشهاي سيستم|Managment|Managment.frmMethodTreeNet|outcall(1)
 40|ساختار اموال|Managment|Managment.frmMethodTreeNet|outcall(2)
 40|روشهاي خدمات|Managment|Managment.frmMethodTreeNet|outcall(3)
-15|Form1|Asset|Asset.MainFrmnew|
+15|سيستم اموال و دارايي ثابت|Asset|Asset.MainFrmnew|
+15|معرفی دارایی ثابت|Asset|Asset.Asset.Equipment.frmEquipmentInsert|
+15|محاسبه استهلاک دارایی ثابت|Asset|Asset.Asset.Equipment.frmEquimentSum|
+15|اطلاعات پایه|Asset|Asset.Asset.BaseInfo.frmBaseInfo|
+15|طبقه دارایی|Asset|Asset.Asset.BaseInfo.frmBaseSort|
+15|ورود مشخصات اموال و دارایی|Asset|Asset.frmImportData|
 15|انتقال اطلاعات به بانک اطلاعاتی(اکسل)|Asset|Asset.FrmImport|
 15|مصرف از انبار|Asset|Asset.FrmImportDlv|
 15|دریافت از انبار|Asset|Asset.FrmImportRec|
