@@ -34,6 +34,8 @@ Public Module Pub1
     Public MyPassWord As String = ""
     Public ReaderAllFlag_ As Boolean
     Public SystemID As Integer
+    ' True when a launcher started the suite: closing a main window then asks nothing.
+    Public LauncherFlag As Boolean
     Public MySubSystemDevCode As Integer
 
     Public Property curDate As String = ""

@@ -177,6 +177,19 @@ Public Module Tools
         Return UserAccess.AccessRight(UserCode, SysCode, MenuCode).IsRead
     End Function
 
+    ' Registers the system DSN the reports' ODBC connections name, in the ODBC data-source file (unixODBC: ODBCINI, else /etc/odbc.ini).
+    Public Function CreateODBCSystemDSN(ByVal ODBCName As String, ByVal ServerName As String, ByVal DatabaseName As String, ByVal Description As String) As Boolean
+        Try
+            Dim Ini As String = If(Environment.GetEnvironmentVariable("ODBCINI"), "/etc/odbc.ini")
+            IO.File.AppendAllText(Ini, vbLf & "[" & ODBCName & "]" & vbLf & "Description=" & Description & vbLf & "Driver=SQL Server" & vbLf &
+                                  "Server=" & ServerName & vbLf & "Database=" & DatabaseName & vbLf)
+            Return True
+        Catch Ex As Exception
+            Message.Msg(Ex.Message)
+            Return False
+        End Try
+    End Function
+
     Public Sub RunCalc()
         Try
             Process.Start(If(Environment.OSVersion.Platform = PlatformID.Unix, "gnome-calculator", "calc.exe"))
