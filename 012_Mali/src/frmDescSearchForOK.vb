@@ -12,7 +12,7 @@ Friend Class frmDescSearchForOK
     Dim fldPBaseCode As String
     Dim RecCount As Short
     Public varCallType As CallTypeEnum
-    Public okdetail As New frmOkDetail
+    Public okdetail As frmOkDetail
     ''' <summary>
     ''' Holds 26 entries, index 0 to 25, for the keys A to Z.
     ''' </summary>

@@ -183,7 +183,7 @@ Partial Class FrmCheqPrint
         '
         Me.imageList1.ImageStream = CType(resources.GetObject("imageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.imageList1.TransparentColor = System.Drawing.Color.Transparent
-        Me.imageList1.Images.SetKeyName(0, "analytics (2).png")
+        If Me.imageList1.Images.Count > 0 Then Me.imageList1.Images.SetKeyName(0, "analytics (2).png")
         '
         'label2
         '
