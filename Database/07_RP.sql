@@ -38,9 +38,25 @@ CREATE TABLE RecBank (
     BankName nvarchar(100) NOT NULL
 )
 GO
+-- Groups of sources/uses in two levels (a group under its parent).
 CREATE TABLE R_RpGroup (
-    RPGroup int NOT NULL PRIMARY KEY,
-    RPGroupDsc nvarchar(100) NOT NULL
+    GrpCode int NOT NULL PRIMARY KEY,
+    RPCode smallint NOT NULL,
+    grpDesc nvarchar(100) NOT NULL,
+    grpLevel smallint NOT NULL DEFAULT 1,
+    grpParentCode int NULL
+)
+GO
+CREATE VIEW R_vwRpGroup
+AS
+SELECT G.GrpCode, G.RPCode, G.grpDesc, G.grpLevel, G.grpParentCode, P.grpDesc AS grpParentDesc
+FROM R_RpGroup G LEFT JOIN R_RpGroup P ON P.GrpCode = G.grpParentCode
+GO
+-- Print layouts of a device: formType 0 the receipt/payment, 1 the status change.
+CREATE TABLE R_RPChapType (
+    DevID smallint NOT NULL,
+    formType smallint NOT NULL,
+    ChapFileName nvarchar(100) NOT NULL
 )
 GO
 -- Sources (RPCode 1) and uses (RPCode 2) a row of a voucher is booked against.
@@ -142,8 +158,8 @@ CREATE TABLE ChequeSerials (
 GO
 CREATE VIEW R_vwRPTypeDsc
 AS
-SELECT T.RPID, T.RPCode, T.RPDsc, T.AstAccCode, T.AstAccCode AS AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 0) AS AccCondition, T.RPGroup, G.RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
-FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode LEFT JOIN R_RpGroup G ON G.RPGroup = T.RPGroup
+SELECT T.RPID, T.RPCode, T.RPDsc, T.AstAccCode, T.AstAccCode AS AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 0) AS AccCondition, T.RPGroup, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
+FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode LEFT JOIN R_RpGroup G ON G.GrpCode = T.RPGroup
 GO
 -- Rows of a voucher as frmRecPay_new's grid loads them (by column name).
 CREATE VIEW R_vwRecPayItemV

@@ -132,6 +132,11 @@ FROM A_preAccDocItems I LEFT JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode
     LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = I.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = I.DetailAccCode2
     LEFT JOIN A_DetailAccIdent D3 ON D3.DetailAccCode = I.DetailAccCode3
 GO
+-- Highest numbers of each year, for the next voucher number.
+CREATE VIEW A_AccDocMaxNo
+AS
+SELECT FinancYear, MAX(TempDocNo) AS MaxTempDocNo, MAX(AlDocNo) AS MaxAlDocNo, MAX(TotalDocNo) AS MaxTotalDocNo FROM A_AccDocuments GROUP BY FinancYear
+GO
 -- Voucher lines with their document and general account, as the balances and ledgers read them.
 CREATE VIEW A_vwAccItems
 AS
@@ -203,4 +208,19 @@ WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@D
     AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
 GROUP BY V.DetailAccCode2, D.DetailAccDesc
 ORDER BY V.DetailAccCode2
+GO
+-- Ledger lines (frmAccObservView) for a date range and account ranges; @Update -1 takes every voucher, 0 the permanent ones only.
+-- @Level (1 general .. 4 cost centre) names the book; the ranges already hold it to its accounts.
+CREATE PROCEDURE AF15_P1 @SDate int, @EDate int, @Update int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int, @FromCost int, @ToCost int,
+    @FromDetail int, @ToDetail int, @DetailDesc nvarchar(200), @SystemID int, @OpCode int, @FirstDoc int, @EndDoc int, @SodZian int, @Remain int,
+    @ArticleDesc nvarchar(200), @Level int
+AS
+SELECT V.FinancYear, V.TempDocNo, CASE WHEN V.AlDocNo > 0 THEN V.AlDocNo ELSE V.TempDocNo END AS DocNo, D.strDocDate AS StrDocDate, V.DocDate,
+    V.TotalAccCode, V.AstAccCode, V.DetailAccCode, V.DetailAccCode2, V.ArticleDesc, V.DebtPrice, V.CredPrice
+FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear AND D.TempDocNo = V.TempDocNo
+WHERE V.DocDate BETWEEN @SDate AND @EDate AND (@Update = -1 OR V.AlDocNo > 0)
+    AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
+    AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
+    AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
+ORDER BY V.DocDate, V.TempDocNo
 GO
