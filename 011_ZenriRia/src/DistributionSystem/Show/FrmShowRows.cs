@@ -105,8 +105,9 @@ WHERE f.TypeNo = @TypeNo AND f.FinancYear = @FinancYear AND f.FactNo = @FactNo";
     {
         public FrmShowActivePromotion() : base("جوایز فعال") { }
         protected override string Sql => @"DECLARE @CurDate VARCHAR(10) = (SELECT dbo.SDate(GETDATE()));
-SELECT ph.PromotionID, ph.PromotionName, ph.StartDate, ph.EndDate FROM dbo.S_PromotionHeader ph
-WHERE ph.Status = 1 AND @CurDate BETWEEN ph.StartDate AND ph.EndDate ORDER BY ph.PromotionID";
+SELECT ph.PromotionID, ph.PromotionName, ph.SupplierID, d.DetailAccDesc AS SupplierName, ph.StartDate, ph.EndDate
+FROM dbo.S_PromotionHeader ph LEFT OUTER JOIN dbo.A_DetailAccIdent d ON d.DetailAccCode = ph.SupplierID
+WHERE ph.PromotionStatus = 1 AND @CurDate BETWEEN ph.StartDate AND ph.EndDate ORDER BY ph.PromotionID";
         protected override SqlParameter[] Parameters => new SqlParameter[0];
     }
 
@@ -115,21 +116,21 @@ WHERE ph.Status = 1 AND @CurDate BETWEEN ph.StartDate AND ph.EndDate ORDER BY ph
     {
         public FrmShowSalesLimited() : base("کالاهای سهمیه بندی شده") { }
         protected override string Sql => @"DECLARE @CurDate VARCHAR(10) = (SELECT dbo.SDate(GETDATE()));
-SELECT l.LimitID, l.StartDate, l.EndDate, d.GoodCode, g.GoodName, d.Amount FROM dbo.S_SalesLimitation l
-INNER JOIN dbo.S_SalesLimitationDetails d ON d.LimitID = l.LimitID LEFT OUTER JOIN dbo.Good g ON g.GoodCode = d.GoodCode
-WHERE l.Status = 1 AND @CurDate BETWEEN l.StartDate AND l.EndDate ORDER BY l.LimitID";
+SELECT l.LimitID, l.StartDate, l.EndDate, l.LimitAmount,
+(CASE l.LimitType WHEN 1 THEN N'سطر فاکتور' WHEN 2 THEN N'روزانه' WHEN 3 THEN N'ماهیانه' WHEN 4 THEN N'سرجمع بازه' ELSE '' END) AS LimitTypeDesc, sg.GoodCode, g.GoodName
+FROM dbo.S_SalesLimitation l INNER JOIN dbo.S_SaleLimitationGoodCode sg ON sg.LimitID = l.LimitID LEFT OUTER JOIN dbo.Good g ON g.GoodCode = sg.GoodCode
+WHERE l.LimitStatus = 1 AND @CurDate BETWEEN l.StartDate AND l.EndDate ORDER BY l.LimitID";
         protected override SqlParameter[] Parameters => new SqlParameter[0];
     }
 
-    // A customer's account, credit and open balance.
+    // A customer's account, contact details and sales total.
     public class FrmCustomerInfo : FrmShowRows
     {
         public string DetailCode1 { get; set; }
         public FrmCustomerInfo() : base("اطلاعات مشتری") { }
-        protected override string Sql => @"SELECT d.DetailAccCode, d.DetailAccDesc, p.Spec15 AS NationalCode, p.Spec37 AS GLN, c.Credit,
-(SELECT SUM(CASE f.TypeNo WHEN 12 THEN 1 ELSE -1 END * (f.Amount * f.Fee + f.AddPercent - f.RedPercent)) FROM dbo.FactV f WHERE f.DetailCode1 = d.DetailAccCode) AS SalesTotal
-FROM dbo.A_DetailAccIdent d LEFT OUTER JOIN dbo.CompanyPersonIdent p ON p.DetailAccCode = d.DetailAccCode
-LEFT OUTER JOIN (SELECT DetailCode, SUM(Credit) AS Credit FROM dbo.GoodCredit GROUP BY DetailCode) c ON c.DetailCode = d.DetailAccCode
+        protected override string Sql => @"SELECT d.DetailAccCode, d.DetailAccDesc, c.Manager, c.EconomicCode, c.Address, c.Tel, c.Mobile, c.Spec15 AS NationalCode, c.Spec37 AS GLN,
+(SELECT SUM(CASE f.TypeNo WHEN 12 THEN 1 ELSE -1 END * (f.Amount * f.Fee + f.AddPercent - f.RedPercent)) FROM dbo.FactV f WHERE f.TypeNo IN (12, 13) AND f.DetailCode1 = d.DetailAccCode) AS SalesTotal
+FROM dbo.A_DetailAccIdent d LEFT OUTER JOIN dbo.CompanyPersonIdent c ON c.CompanyCode = d.DetailAccCode
 WHERE d.DetailAccCode = @DetailCode1";
         protected override SqlParameter[] Parameters => new[] { P("@DetailCode1", DetailCode1) };
     }
@@ -144,9 +145,9 @@ WHERE d.DetailAccCode = @DetailCode1";
         public string RDNo { get; set; }
         public int idRD { get; set; }
         public FrmRptStockDocDetails() : base("جزئیات حواله") { }
-        protected override string Sql => @"SELECT g.GoodCode, gg.GoodName, CAST(g.Amount AS bigint) AS Amount, b.BatchNo, h.StrDate
+        protected override string Sql => @"SELECT g.GoodCode, gg.GoodName, g.BatchNo, g.BatchYear, b.batchDsc, CAST(g.Amount AS bigint) AS Amount, h.StrDate
 FROM dbo.GoodRecDlv g INNER JOIN dbo.GoodRecDlvH h ON h.idRD = g.idRD INNER JOIN dbo.Good gg ON gg.GoodCode = g.GoodCode
-LEFT OUTER JOIN dbo.G_GoodBatch b ON b.BatchID = g.BatchID WHERE g.idRD = @idRD";
+LEFT OUTER JOIN dbo.G_GoodBatch b ON b.batchNo = g.BatchNo AND b.FinancYear = g.BatchYear AND b.GoodCode = g.GoodCode WHERE g.idRD = @idRD";
         protected override SqlParameter[] Parameters => new[] { P("@idRD", idRD) };
         protected override string Info => TypeName + " " + RDNo + "   مرکز: " + DSID + " " + DSName;
     }
