@@ -130,9 +130,26 @@ CREATE TABLE RecPayItem (
     BranchItem int NULL
 )
 GO
+-- One status change of several cheques (frmStatusChange); StatusSerial numbers them per year and device.
+CREATE TABLE R_RPStatusHeader (
+    idRPS int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FinancYear nvarchar(4) NOT NULL,
+    DevID smallint NOT NULL,
+    StatusCode smallint NOT NULL,
+    StatusSerial int NOT NULL,
+    Description nvarchar(500) NULL,
+    SerialNo nvarchar(50) NULL,
+    UserCode int NULL
+)
+GO
 CREATE TABLE R_RPStatus (
     idStatus int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     idRP int NOT NULL,
+    idRPS int NULL,
+    Description nvarchar(500) NULL,
+    SerialNo nvarchar(50) NULL,
+    RPID int NULL,
+    RPCode smallint NULL,
     FinancYear nvarchar(4) NOT NULL,
     DevID smallint NOT NULL,
     ReceiveNo int NOT NULL,
@@ -226,6 +243,44 @@ SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, T.AstAccCode, NULLIF
 FROM RecPayItem I INNER JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode
 WHERE I.idRP = @idRP
 UPDATE RecPay SET TempDocNo = @tempDocNo, idAutoDoc = @idAutoDoc WHERE idRP = @idRP
+GO
+-- Header of a status change: the caller's columns and values, with the next StatusSerial of the year and device.
+CREATE PROCEDURE R_spInsertStatus @FinancYear nvarchar(4), @DevID smallint, @StatusCode smallint, @Fields nvarchar(2000), @Values nvarchar(4000)
+AS
+DECLARE @Serial int, @sql nvarchar(max)
+SELECT @Serial = ISNULL(MAX(StatusSerial), 0) + 1 FROM R_RPStatusHeader WHERE FinancYear = @FinancYear AND DevID = @DevID
+SET @sql = 'INSERT INTO R_RPStatusHeader (' + @Fields + ', StatusSerial) VALUES (' + @Values + ', ' + CAST(@Serial AS nvarchar(20)) + ')'
+EXEC (@sql)
+GO
+-- The voucher of one cheque's status change: the new status's account (or @AstAcc, the source/use chosen) against the account the
+-- cheque stood on before (the previous status's account, else the instrument's), for the cheque's amount; the status row keeps it.
+CREATE PROCEDURE R_spCreateAutoDoc_stChng @idStatus int, @OpCode int, @sysCode smallint, @AstAcc int, @DetailAcc2 int, @PArticl4 nvarchar(200), @UserCode int
+AS
+DECLARE @idRP int, @FinancYear nvarchar(4), @DevID smallint, @Status smallint, @Date int, @StrDate nvarchar(10), @RPCode smallint, @Price decimal(18,0),
+    @NewAst int, @OldAst int, @OldDetail int, @Desc nvarchar(500), @No int, @idAutoDoc int
+SELECT @idRP = S.idRP, @FinancYear = S.FinancYear, @DevID = S.DevID, @Status = S.StatusCode, @Date = S.StatusDate, @StrDate = S.StrStatusDate,
+    @NewAst = T.AstCode, @Desc = T.StatusName + N' ' + D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(CAST(R.CheqNo AS nvarchar(20)), '') + ISNULL(@PArticl4, ''),
+    @RPCode = R.RPCode, @Price = R.Price, @OldAst = D.AstCode, @OldDetail = R.DetailCode2
+FROM R_RPStatus S INNER JOIN RecPay R ON R.idRP = S.idRP INNER JOIN R_Device D ON D.DevID = S.DevID
+    LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode
+WHERE S.idStatus = @idStatus
+IF @idRP IS NULL RETURN
+IF @AstAcc > 0 SET @NewAst = @AstAcc
+SELECT TOP 1 @OldAst = ISNULL(T.AstCode, @OldAst), @OldDetail = ISNULL(NULLIF(P.DetailCode, 0), @OldDetail)
+FROM R_RPStatus P LEFT JOIN R_StatusType T ON T.DevID = P.DevID AND T.StatusCode = P.StatusCode
+WHERE P.idRP = @idRP AND P.idStatus < @idStatus ORDER BY P.idStatus DESC
+SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode, DocOpCode)
+VALUES (@FinancYear, @No, @Desc, @Date, @StrDate, 1, @sysCode, @UserCode, @OpCode)
+INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, @sysCode, @FinancYear, @No)
+SET @idAutoDoc = SCOPE_IDENTITY()
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @NewAst, NULLIF(@DetailAcc2, 0), @Desc, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END
+FROM A_AstAccIdent A WHERE A.AstAccCode = @NewAst
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail, 0), @Desc, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END
+FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
+UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 401, N'شماره چك', N'تاريخ سررسيد')

@@ -216,7 +216,7 @@ Friend Class frmStatusChange
 
         ' Check That Recpay Exist
 
-        Sqlstr = "RacPay"
+        Sqlstr = "RecPay"
         rs = UseX(Sqlstr, "idRP = " & idRP & " And lastStatus = " & FStatus.SelectedValue)
         If rs.Rows.Count = 0 Then
             Call PushErr("CmdSave: این تغییر وضعیت موجود نیست! ", hPTR)
