@@ -175,14 +175,14 @@ CREATE TABLE ChequeSerials (
 GO
 CREATE VIEW R_vwRPTypeDsc
 AS
-SELECT T.RPID, T.RPCode, T.RPDsc, T.AstAccCode, T.AstAccCode AS AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 0) AS AccCondition, T.RPGroup, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
+SELECT T.RPID, T.RPCode, T.RPDsc, T.AstAccCode, T.AstAccCode AS AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.RPGroup, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
 FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode LEFT JOIN R_RpGroup G ON G.GrpCode = T.RPGroup
 GO
 -- Rows of a voucher as frmRecPay_new's grid loads them (by column name).
 CREATE VIEW R_vwRecPayItemV
 AS
 SELECT I.idRow, I.idRP, I.FinancYear, I.DevID, I.ReceiveNo, I.RPCode, I.BaseYear, I.BaseNo, T.RPDsc, I.DetailCode1, I.RowPrice, I.RowTax, I.Creditdays, I.RowDesc, I.RPID,
-    ISNULL(A.AccCondition, 0) AS AccCondition, I.BaseTypeNo, I.BaseType, T.AstAccCode AS AstCode, T.MaliatAstCode, I.BranchItem
+    ISNULL(A.AccCondition, 1) AS AccCondition, I.BaseTypeNo, I.BaseType, T.AstAccCode AS AstCode, T.MaliatAstCode, I.BranchItem
 FROM RecPayItem I LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode
 GO
 CREATE VIEW RecPayV

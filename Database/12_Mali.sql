@@ -1,22 +1,4 @@
 -- Mali (012) and the shared voucher screens of RP (007): accounts, vouchers, drafts and the four trial-balance levels.
-CREATE TABLE A_TotalAccIdent (
-    TotalAccCode int NOT NULL PRIMARY KEY,
-    TotalAccDesc nvarchar(200) NOT NULL,
-    SubGrpCode int NULL,
-    AccNature smallint NOT NULL DEFAULT 0
-)
-GO
--- AccCondition, AccCondition2, AccCondition3: whether a line on the account needs a detail account 1, 2 (cost centre), 3.
-CREATE TABLE A_AstAccIdent (
-    AstAccCode int NOT NULL PRIMARY KEY,
-    AstAccDesc nvarchar(200) NOT NULL,
-    TotalAccCode int NULL,
-    AccCondition smallint NOT NULL DEFAULT 0,
-    AccCondition2 smallint NOT NULL DEFAULT 0,
-    AccCondition3 smallint NOT NULL DEFAULT 0,
-    AutoDocflag bit NOT NULL DEFAULT 0
-)
-GO
 CREATE TABLE A_AccDocuments (
     FinancYear nvarchar(4) NOT NULL,
     TempDocNo int NOT NULL,
@@ -108,7 +90,8 @@ CREATE TABLE A_AstMap (
 GO
 CREATE VIEW A_AstDsc
 AS
-SELECT A.AstAccCode, A.AstAccDesc, A.TotalAccCode, T.TotalAccDesc, A.AccCondition, A.AccCondition2, A.AccCondition3, A.AutoDocflag
+SELECT A.AstAccCode, A.AstAccDesc, A.TotalAccCode, T.TotalAccDesc, ISNULL(A.AccCondition, 1) AS AccCondition, ISNULL(A.AccCondition2, 1) AS AccCondition2,
+    ISNULL(A.AccCondition3, 1) AS AccCondition3, ISNULL(A.AutoDocFlag, 0) AS AutoDocflag
 FROM A_AstAccIdent A LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
 GO
 -- Voucher lines as the voucher grids load them (by column name), with the account names and the accounts' detail conditions.
@@ -116,7 +99,7 @@ CREATE VIEW A_vwAccDocuments
 AS
 SELECT I.idRow, I.FinancYear, I.TempDocNo, D.AlDocNo, D.DocDate, D.strDocDate, D.DocDesc, I.AstAccCode, A.AstAccDesc, T.TotalAccDesc,
     I.DetailAccCode, D1.DetailAccDesc, I.DetailAccCode2, D2.DetailAccDesc AS DetailAccDesc2, I.DetailAccCode3, D3.DetailAccDesc AS DetailAccDesc3,
-    I.ArticleDesc, I.DebtPrice, I.CredPrice, I.Amount, A.AccCondition, A.AccCondition2, A.AccCondition3
+    I.ArticleDesc, I.DebtPrice, I.CredPrice, I.Amount, ISNULL(A.AccCondition, 1) AS AccCondition, ISNULL(A.AccCondition2, 1) AS AccCondition2, ISNULL(A.AccCondition3, 1) AS AccCondition3
 FROM A_AccDocItems I INNER JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
     LEFT JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
     LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = I.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = I.DetailAccCode2
@@ -127,7 +110,7 @@ CREATE VIEW A_vwpreAccDocItems
 AS
 SELECT I.idRow, I.preUserCode, I.PTempDocNo, I.DocDesc, I.DocDate, I.FinancYear, I.TempDocNo, I.AstAccCode, A.AstAccDesc, T.TotalAccDesc,
     I.DetailAccCode, D1.DetailAccDesc, I.DetailAccCode2, D2.DetailAccDesc AS DetailAccDesc2, I.DetailAccCode3, D3.DetailAccDesc AS DetailAccDesc3,
-    I.ArticleDesc, I.DebtPrice, I.CredPrice, I.Amount, A.AccCondition, A.AccCondition2, A.AccCondition3
+    I.ArticleDesc, I.DebtPrice, I.CredPrice, I.Amount, ISNULL(A.AccCondition, 1) AS AccCondition, ISNULL(A.AccCondition2, 1) AS AccCondition2, ISNULL(A.AccCondition3, 1) AS AccCondition3
 FROM A_preAccDocItems I LEFT JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
     LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = I.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = I.DetailAccCode2
     LEFT JOIN A_DetailAccIdent D3 ON D3.DetailAccCode = I.DetailAccCode3
