@@ -207,3 +207,22 @@ WHERE V.DocDate BETWEEN @SDate AND @EDate AND (@Update = -1 OR V.AlDocNo > 0)
     AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
 ORDER BY V.DocDate, V.TempDocNo
 GO
+-- Removes the lines one automatic posting made (@idAutoDoc), or the whole voucher without it; the header goes once no line is left.
+-- With only @idAutoDoc given, the voucher is the one that posting belongs to.
+CREATE PROCEDURE A_spDeleteDoc @FinancYear nvarchar(4) = NULL, @TempDocNo int = NULL, @idAutoDoc int = NULL
+AS
+IF @idAutoDoc IS NOT NULL AND (@FinancYear IS NULL OR @TempDocNo IS NULL)
+    SELECT @FinancYear = FinancYear, @TempDocNo = TempDocNo FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+IF @idAutoDoc IS NULL
+BEGIN
+    DELETE FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+    DELETE FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+END
+ELSE
+BEGIN
+    DELETE FROM A_AccDocItems WHERE idAutoDoc = @idAutoDoc
+    DELETE FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+END
+IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo)
+    DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+GO

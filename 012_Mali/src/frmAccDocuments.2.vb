@@ -405,7 +405,7 @@ L1:
             If ExecuteX(" Delete From A_AccDocItems Where " & cond, False, 200, False, True, 0, Nothing) > 0 Then
             End If
 
-            If ExecuteX(" Delete From A_AccDocuments Where " & cond, False, 200, False, True, 0, Nothing) > 0 Then
+            If ExecuteX(" Delete From A_AccDocuments Where " & cond, False, 200, False, True, 0, Nothing) < 0 Then
                 Exit Function
             End If
 

@@ -278,7 +278,7 @@ Partial Friend Class frmAccDocuments
             ' grid, so the grid must hold every line that should be kept.
             cond = " FinancYear = '" & Replace(FinancYear.Text, "'", "''") & "' And TempDocNo = " & CStr(Val(TempDocNo.Text))
 
-            If JMPUB.SQLLib.ExecuteX(" Delete From A_AccDocItems Where " & cond, False, 200, False, True, 0, Nothing) > 0 Then
+            If JMPUB.SQLLib.ExecuteX(" Delete From A_AccDocItems Where " & cond, False, 200, False, True, 0, Nothing) < 0 Then
                 save = False
                 Exit Function
             End If

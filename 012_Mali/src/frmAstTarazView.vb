@@ -151,7 +151,7 @@ Friend Class frmAstTarazView
         SumDebtPrice.Text = 0
         SumCredPrice.Text = 0
 
-        Do While Not dReader.Read
+        Do While dReader.Read
             SumDebtPrice.Text = SumDebtPrice.Text + Val(dReader.Item("DebtPrice"))
             SumCredPrice.Text = SumCredPrice.Text + Val(dReader.Item("CredPrice"))
         Loop

@@ -243,7 +243,7 @@ Partial Friend Class frmDetClasOverView
                             End If
                             SumDebtPrice.Text = CStr(0)
                             SumCredPrice.Text = CStr(0)
-                            While Not adcTotaltmp.Read
+                            While adcTotaltmp.Read
                                 ' With Option Strict Off, a string plus a number adds numerically,
                                 ' so Text is read as a number, increased by the column value and
                                 ' written back as text.

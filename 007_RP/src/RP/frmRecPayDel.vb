@@ -99,7 +99,7 @@ ExitProc:
 				mDetailCode2 = Me.fgList.get_TextMatrix(i, 12)
 			End If
 		Next 
-		stm = "update RecPay set lastStatus = " & Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 11) & " , strStatusDate = " & Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 2) & " , StatusDate = " & DateConvert.DtoN(Trim(Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 2)))
+		stm = "update RecPay set lastStatus = " & Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 11) & " , strStatusDate = '" & Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 2) & "' , StatusDate = " & DateConvert.DtoN(Trim(Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 2)))
 		If Trim(Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 12)) <> "" Then
 			stm = stm & " , DetailCode2 = " & Me.fgList.get_TextMatrix(Me.fgList.Rows - 2, 12)
 		Else
