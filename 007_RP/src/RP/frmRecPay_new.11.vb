@@ -349,7 +349,7 @@ Err:
         If e.KeyCode = Keys.Enter Then
             ' Enter copies the focused invoice into the form: its year, its number, its remaining
             ' balance as the row amount, and its days overdue.
-            FinancYear.Text = GVFactSOpen.GetFocusedRowCellValue("FinancYear")
+            txtBaseYear.Text = GVFactSOpen.GetFocusedRowCellValue("FinancYear")
             txtBaseNo.Text = GVFactSOpen.GetFocusedRowCellValue("FactNo")
             RowPrice.Value = GVFactSOpen.GetFocusedRowCellValue("RemPrice")
             CreditDays.Text = GVFactSOpen.GetFocusedRowCellValue("LeavedDate")

@@ -127,7 +127,7 @@ Partial Friend Class frmRecPay_new
         End Select
 
         If adcRecPayType.Current("BaseType") = 5 Then
-            RowPrice.Value = IIf(rs.Rows(0).Item("remPrice") > remPrice, rs.Rows(0).Item("remPrice"), rs.Rows(0).Item("remPrice"))
+            RowPrice.Value = IIf(rs.Rows(0).Item("remPrice") > remPrice, remPrice, rs.Rows(0).Item("remPrice"))
             CreditDays.Text = JMPUB.Tools.NullCheck(DateConvert.DtoN(StrCheqDate.Text) - (rs.Rows(0).Item("LeavedDate") + Pub1.curDateN), "0")
         End If
         tlbMain.Items("TlbGrpPrn").Enabled = True

@@ -75,13 +75,13 @@ Partial Class frmRecPay_new
         ' Columns are matched by Caption, not by ColumnName.
         For Each Column As DataColumn In RS.Columns
             Select Case Column.Caption
-                Case "DevID" : DevID = Column.Caption
-                Case "FinancYear" : FinancYear = Column.Caption
-                Case "ReceiveNo" : ReciveNo = Column.Caption
+                Case "DevID" : DevID = RS.Rows(0)(Column.ColumnName)
+                Case "FinancYear" : FinancYear = RS.Rows(0)(Column.ColumnName)
+                Case "ReceiveNo" : ReciveNo = RS.Rows(0)(Column.ColumnName)
             End Select
         Next
 
-        If DeviceID <> -1 And FinancYear <> -1 And DevType <> -1 Then
+        If DevID <> -1 And FinancYear <> -1 And ReciveNo <> -1 Then
             ' Only records from the current financial year may be opened. Val turns the stored
             ' year into a number before comparing.
             If FinancYear <> Val(objYear.Financyear) Then
