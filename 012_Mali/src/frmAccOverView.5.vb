@@ -280,7 +280,7 @@ Partial Friend Class frmAccOverView
             ' bound, so the ledger covers only that account. The code bounds are positional, in
             ' the order total, ledger, detail, cost centre. The last three flags are 1 when
             ' checked and 0 otherwise.
-            .outcall(Me, 2, FinancYear.Text, SDocDate.Text, EDocDate.Text, FromTotal.Text, ToTotal.Text, AstView.GetFocusedRowCellValue("AccCode"), AstView.GetFocusedRowCellValue("AccCode"), FromDetail.Text, ToDetail.Text, FromCost.Text, ToCost.Text, SystemID.SelectedValue, Opcode.SelectedValue, AstView.GetFocusedRowCellValue("AccCode"), IIf(_ssdoctype_0.Checked, -1, 0), ArticleDesc.Text, DetailDesc.Text, IIf(ChkSodZian.CheckState = CheckState.Checked, 1, 0), IIf(ChkFirstDoc.CheckState = CheckState.Checked, 1, 0), IIf(ChkEndDoc.CheckState = CheckState.Checked, 1, 0))
+            .outcall(Me, 2, FinancYear.Text, SDocDate.Text, EDocDate.Text, FromTotal.Text, ToTotal.Text, AstView.GetFocusedRowCellValue("AccCode"), AstView.GetFocusedRowCellValue("AccCode"), FromDetail.Text, ToDetail.Text, FromCost.Text, ToCost.Text, SystemID.SelectedValue, Opcode.SelectedValue, AstView.GetFocusedRowCellValue("AccDesc"), IIf(_ssdoctype_0.Checked, -1, 0), ArticleDesc.Text, DetailDesc.Text, IIf(ChkSodZian.CheckState = CheckState.Checked, 1, 0), IIf(ChkFirstDoc.CheckState = CheckState.Checked, 1, 0), IIf(ChkEndDoc.CheckState = CheckState.Checked, 1, 0))
         End With
     End Sub
     Private Sub BtnDetailBook_Click(sender As Object, e As EventArgs) Handles BtnDetailBook.Click

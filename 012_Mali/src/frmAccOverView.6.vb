@@ -296,13 +296,13 @@ Partial Friend Class frmAccOverView
         Pub1.state = 2
         If CostView.RowCount <= 0 Then Exit Sub
         Dim f = New frmAccObservView
-        ' Both detail bounds are the focused detail row's code, so the ledger covers that single
-        ' detail account within FromCost..ToCost. The document-type flag is -1 or 0, and the three
+        ' Both cost bounds are the focused cost row's code, so the ledger covers that single
+        ' cost centre within FromDetail..ToDetail. The document-type flag is -1 or 0, and the three
         ' check boxes are passed as 1 or 0 Shorts.
         f.outcall(Me, 4, FinancYear.Text, SDocDate.Text, EDocDate.Text, FromTotal.Text, ToTotal.Text, _
                   FromAsstant.Text, ToAsstant.Text, _
-                  Detailview.GetFocusedRowCellValue("AccCode"), Detailview.GetFocusedRowCellValue("AccCode"), FromCost.Text, ToCost.Text, CStr(SystemID.SelectedValue), CStr(Opcode.SelectedValue), _
-                  Detailview.GetFocusedRowCellValue("AccDesc"), CShort(IIf(_ssdoctype_0.Checked, -1, 0)), ArticleDesc.Text, DetailDesc.Text, _
+                  FromDetail.Text, ToDetail.Text, CostView.GetFocusedRowCellValue("AccCode"), CostView.GetFocusedRowCellValue("AccCode"), CStr(SystemID.SelectedValue), CStr(Opcode.SelectedValue), _
+                  CostView.GetFocusedRowCellValue("AccDesc"), CShort(IIf(_ssdoctype_0.Checked, -1, 0)), ArticleDesc.Text, DetailDesc.Text, _
                   CShort(IIf(ChkSodZian.CheckState = CheckState.Checked, 1, 0)), CShort(IIf(ChkFirstDoc.CheckState = CheckState.Checked, 1, 0)), _
                   CShort(IIf(ChkEndDoc.CheckState = CheckState.Checked, 1, 0)))
     End Sub

@@ -252,6 +252,7 @@ Partial Friend Class frmAccObservView
             ' FormatNumber with 0 digits rounds the totals to whole amounts.
             SumDebtPrice.Text = FormatNumber(CStr(TDebt_price), 0)
             SumCredPrice.Text = FormatNumber(CStr(TCred_price), 0)
+            If TDebt_price > TCred_price Then Mremain_price = TDebt_price - TCred_price Else Cremain_price = TCred_price - TDebt_price
             SumDebtRemain.Text = FormatNumber(CStr(System.Math.Abs(Mremain_price)), 0)
             SumCredRemain.Text = FormatNumber(CStr(System.Math.Abs(Cremain_price)), 0)
 

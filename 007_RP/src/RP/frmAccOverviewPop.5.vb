@@ -227,9 +227,9 @@ Partial Friend Class frmAccOverViewPop
 
         If CostView.RowCount <= 0 Then Exit Sub
         Dim FRep As New frmAccObservView
-        ' The detail range sent is the focused detail row's code for both bounds, so the ledger
-        ' opens for that one account. The other levels keep their current ranges.
-        Call FRep.outcall(Me, 4, _FinancYear, _SDocDate, _EDocDate, _FromTotal, _ToTotal, _FromAsstant, _ToAsstant, Detailview.GetFocusedRowCellValue("AccCode"), Detailview.GetFocusedRowCellValue("AccCode"), _FromCost, _ToCost, _SystemID, _Opcode, Detailview.GetFocusedRowCellValue("AccDesc"), _docType, "", "", 1, 1, 1)
+        ' The cost range sent is the focused cost row's code for both bounds, so the ledger
+        ' opens for that one cost centre. The other levels keep their current ranges.
+        Call FRep.outcall(Me, 4, _FinancYear, _SDocDate, _EDocDate, _FromTotal, _ToTotal, _FromAsstant, _ToAsstant, _FromDetail, _ToDetail, CostView.GetFocusedRowCellValue("AccCode"), CostView.GetFocusedRowCellValue("AccCode"), _SystemID, _Opcode, CostView.GetFocusedRowCellValue("AccDesc"), _docType, "", "", 1, 1, 1)
 
     End Sub
 
