@@ -15,6 +15,7 @@ Friend Class frmAstTarazView
         txtDetailAccCode.Text = CStr(pDetailAccCode)
         txtdetailAccDesc.Text = pDetailAccDesc
         TotalAccCode_valid()
+        ShowDialog()
     End Sub
 
     Private Sub frmAstTarazView_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated

@@ -13,6 +13,7 @@ Friend Class frmDetTarazView
         txtclassCode.Text = pClassCode
         txtclassdesc.Text = pClassDesc
         Call AstAccCode_Valid()
+        ShowDialog()
     End Sub
     Private Sub AstAccCode_KeyDown(ByRef KeyCode As Short, ByRef Shift As Short)
         Dim Srchtxt As String

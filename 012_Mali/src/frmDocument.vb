@@ -226,6 +226,7 @@ Err_Renamed:
             Case 0
                 LoadData(ssdoctype(0).Checked, DateConvert.DtoN(SDocDate.Text), DateConvert.DtoN(EDocDate.Text))
             Case 1
+                Me.Close()
             Case 2
                 With flxBook
                     Dim FDocument_ As New frmDocumentRecodring()
@@ -411,7 +412,7 @@ Err_Renamed:
     ''' Rebuilds the balance tree. AllDoc_ comes from ssdoctype(0); True passes 1 and False passes
     ''' 0.
     ''' </summary>
-    Public Sub LoadData(ByRef AllDoc_ As Boolean, ByRef FromDate_ As Short, ByRef ToDate As Short)
+    Public Sub LoadData(ByRef AllDoc_ As Boolean, ByRef FromDate_ As Integer, ByRef ToDate As Integer)
         Dim i As Short
         Dim NextCol_ As Short = 1
 
@@ -681,9 +682,6 @@ Err_Report:
             Case System.Windows.Forms.MouseButtons.Right
                 Me.ContextMenuStrip = contextMenuBalance_
 
-                AddHandler TolBook_.Click, AddressOf TolBook__Click
-                AddHandler AstBook_.Click, AddressOf AstBook__Click
-                AddHandler AccBook_.Click, AddressOf AccBook__Click
         End Select
     End Sub
 End Class

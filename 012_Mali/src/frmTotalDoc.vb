@@ -158,7 +158,7 @@ Friend Class frmTotalDoc
                 Ind = SQLLib.ExecuteX(sqlstring, False, 200, False, False, ErrNo + 1, Nothing)
 
                 ' A failure stops the loop, and rows already written by this loop stay written.
-                If Ind < -1 Then GoTo ErrHandler
+                If Ind < 0 Then GoTo ErrHandler
             Next i
         End With
         Exit Sub
