@@ -226,3 +226,13 @@ END
 IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo)
     DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
 GO
+-- Where posting to the legal books starts: the first voucher of the year that has no permanent number yet.
+CREATE PROCEDURE A_MaxAlDocNo @FinancYear nvarchar(4)
+AS
+SELECT TOP 1 FinancYear, DocDate FROM A_AccDocuments WHERE FinancYear = @FinancYear AND AlDocNo = 0 ORDER BY DocDate, TempDocNo
+GO
+-- The last legal-book (total) number of each year.
+CREATE VIEW A_AccDocLastTotNo
+AS
+SELECT FinancYear, MAX(TotalDocNo) AS TotalDocNo FROM A_AccDocuments WHERE TotalDocNo > 0 GROUP BY FinancYear
+GO
