@@ -66,7 +66,11 @@ CREATE TABLE A_preAccDocItems (
     ArticleDesc nvarchar(500) NULL,
     DebtPrice decimal(18,0) NOT NULL DEFAULT 0,
     CredPrice decimal(18,0) NOT NULL DEFAULT 0,
-    Amount decimal(18,3) NULL
+    Amount decimal(18,3) NULL,
+    AccCondition smallint NULL,
+    TotalAccDesc nvarchar(200) NULL,
+    AstAccDesc nvarchar(200) NULL,
+    DetailAccDesc nvarchar(200) NULL
 )
 GO
 CREATE TABLE A_ArticleIdent (
