@@ -132,69 +132,146 @@ SELECT I.FinancYear, I.TempDocNo, D.AlDocNo, D.DocDate, D.DocStatus, D.SystemCod
 FROM A_AccDocItems I INNER JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
     INNER JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode
 GO
--- Trial balance, general level. @DocType 1 keeps permanent vouchers only; -1 for @SystemID or @OpCode means all.
-CREATE PROCEDURE A_BalTot @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int,
-    @FromCost int, @ToCost int, @FromDetail int, @ToDetail int, @ArticleDesc nvarchar(200), @SystemID int, @OpCode int, @p1 int, @p2 int, @p3 nvarchar(200)
+-- The four trial-balance levels (general, subsidiary, detail, cost centre) over one set of filters.
+-- @DocType 1 keeps permanent vouchers only; -1 for @SystemID or @OpCode means all; @Parent (when not NULL) keeps the lines of one account
+-- of the level above (the general account for the subsidiary level, the subsidiary account for the detail level).
+CREATE PROCEDURE A_spBalance @Level int, @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int,
+    @FromCost int, @ToCost int, @FromDetail int, @ToDetail int, @ArticleDesc nvarchar(200), @SystemID int, @OpCode int, @Parent int
 AS
-SELECT CAST(0 AS bit) AS Sel, V.TotalAccCode AS AccCode, T.TotalAccDesc AS AccDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
-    CASE WHEN SUM(V.DebtPrice) > SUM(V.CredPrice) THEN SUM(V.DebtPrice) - SUM(V.CredPrice) ELSE 0 END AS RemainDebt,
-    CASE WHEN SUM(V.CredPrice) > SUM(V.DebtPrice) THEN SUM(V.CredPrice) - SUM(V.DebtPrice) ELSE 0 END AS RemainCred,
-    CASE WHEN SUM(V.DebtPrice) >= SUM(V.CredPrice) THEN N'بد' ELSE N'بس' END AS RS
-FROM A_vwAccItems V LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = V.TotalAccCode
-WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType <> 1 OR V.AlDocNo > 0)
-    AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
-    AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
-    AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
-GROUP BY V.TotalAccCode, T.TotalAccDesc
-ORDER BY V.TotalAccCode
+SELECT CAST(0 AS bit) AS Sel, B.AccCode, B.AccDesc, B.DebtPrice, B.CredPrice,
+    CASE WHEN B.DebtPrice > B.CredPrice THEN B.DebtPrice - B.CredPrice ELSE 0 END AS RemainDebt,
+    CASE WHEN B.CredPrice > B.DebtPrice THEN B.CredPrice - B.DebtPrice ELSE 0 END AS RemainCred,
+    CASE WHEN B.DebtPrice >= B.CredPrice THEN N'بد' ELSE N'بس' END AS RS
+FROM (SELECT CASE @Level WHEN 1 THEN V.TotalAccCode WHEN 2 THEN V.AstAccCode WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END AS AccCode,
+        CASE @Level WHEN 1 THEN T.TotalAccDesc WHEN 2 THEN A.AstAccDesc WHEN 3 THEN D1.DetailAccDesc ELSE D2.DetailAccDesc END AS AccDesc,
+        SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice
+    FROM A_vwAccItems V LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = V.TotalAccCode LEFT JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
+        LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = V.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = V.DetailAccCode2
+    WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType <> 1 OR V.AlDocNo > 0)
+        AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
+        AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
+        AND (@Level < 3 OR ISNULL(CASE @Level WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END, 0) > 0)
+        AND (@Parent IS NULL OR (@Level = 2 AND V.TotalAccCode = @Parent) OR (@Level = 3 AND V.AstAccCode = @Parent))
+        AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
+    GROUP BY CASE @Level WHEN 1 THEN V.TotalAccCode WHEN 2 THEN V.AstAccCode WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END,
+        CASE @Level WHEN 1 THEN T.TotalAccDesc WHEN 2 THEN A.AstAccDesc WHEN 3 THEN D1.DetailAccDesc ELSE D2.DetailAccDesc END) B
+ORDER BY B.AccCode
 GO
--- Trial balance, subsidiary level (same parameters).
-CREATE PROCEDURE A_BalAstShow @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int,
-    @FromCost int, @ToCost int, @FromDetail int, @ToDetail int, @ArticleDesc nvarchar(200), @SystemID int, @OpCode int, @p1 int, @p2 int, @p3 nvarchar(200)
+-- Trial balance, general level. Its callers send three shapes: (year, from date, to date, doc type, 8 range bounds, description, system,
+-- op code, 2 flags, article) from RP; (from date, to date, doc type, 8 range bounds, detail description, system, op code, 3 flags, article)
+-- from Mali's balance screen; (year, from date, to date, account of the level above) from Mali's drill-downs. Empty bounds are open.
+CREATE PROCEDURE A_BalTot @a1 nvarchar(200), @a2 nvarchar(200), @a3 nvarchar(200), @a4 nvarchar(200) = NULL, @a5 nvarchar(200) = NULL, @a6 nvarchar(200) = NULL,
+    @a7 nvarchar(200) = NULL, @a8 nvarchar(200) = NULL, @a9 nvarchar(200) = NULL, @a10 nvarchar(200) = NULL, @a11 nvarchar(200) = NULL, @a12 nvarchar(200) = NULL,
+    @a13 nvarchar(200) = NULL, @a14 nvarchar(200) = NULL, @a15 nvarchar(200) = NULL, @a16 nvarchar(200) = NULL, @a17 nvarchar(200) = NULL, @a18 nvarchar(200) = NULL
 AS
-SELECT CAST(0 AS bit) AS Sel, V.AstAccCode AS AccCode, A.AstAccDesc AS AccDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
-    CASE WHEN SUM(V.DebtPrice) > SUM(V.CredPrice) THEN SUM(V.DebtPrice) - SUM(V.CredPrice) ELSE 0 END AS RemainDebt,
-    CASE WHEN SUM(V.CredPrice) > SUM(V.DebtPrice) THEN SUM(V.CredPrice) - SUM(V.DebtPrice) ELSE 0 END AS RemainCred,
-    CASE WHEN SUM(V.DebtPrice) >= SUM(V.CredPrice) THEN N'بد' ELSE N'بس' END AS RS
-FROM A_vwAccItems V LEFT JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
-WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType <> 1 OR V.AlDocNo > 0)
-    AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
-    AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
-    AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
-GROUP BY V.AstAccCode, A.AstAccDesc
-ORDER BY V.AstAccCode
+DECLARE @Y nvarchar(4), @FD int, @TD int, @DT int, @FT int, @TT int, @FA int, @TA int, @FC int, @TC int, @FDe int, @TDe int, @Art nvarchar(200), @Sys int, @Op int, @Parent int
+IF @a5 IS NULL
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
+END
+ELSE IF LEN(LTRIM(@a1)) = 8
+BEGIN
+    SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
+        @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
+        @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
+    SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
+    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
+END
+ELSE
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = CAST(@a4 AS int), @FT = CAST(NULLIF(@a5, '') AS int), @TT = CAST(NULLIF(@a6, '') AS int),
+        @FA = CAST(NULLIF(@a7, '') AS int), @TA = CAST(NULLIF(@a8, '') AS int), @FC = CAST(NULLIF(@a9, '') AS int), @TC = CAST(NULLIF(@a10, '') AS int),
+        @FDe = CAST(NULLIF(@a11, '') AS int), @TDe = CAST(NULLIF(@a12, '') AS int), @Art = ISNULL(@a13, ''), @Sys = CAST(NULLIF(@a14, '') AS int), @Op = CAST(NULLIF(@a15, '') AS int)
+END
+EXEC A_spBalance 1, @Y, @FD, @TD, @DT, ISNULL(@FT, 0), ISNULL(@TT, 2147483647), ISNULL(@FA, 0), ISNULL(@TA, 2147483647), ISNULL(@FC, 0), ISNULL(@TC, 2147483647),
+    ISNULL(@FDe, 0), ISNULL(@TDe, 2147483647), @Art, ISNULL(@Sys, -1), ISNULL(@Op, -1), @Parent
 GO
--- Trial balance, detail level (same parameters; lines without a detail account are left out).
-CREATE PROCEDURE AF25_P1 @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int,
-    @FromCost int, @ToCost int, @FromDetail int, @ToDetail int, @ArticleDesc nvarchar(200), @SystemID int, @OpCode int, @p1 int, @p2 int, @p3 nvarchar(200)
+-- Trial balance, subsidiary level. Its callers send three shapes: (year, from date, to date, doc type, 8 range bounds, description, system,
+-- op code, 2 flags, article) from RP; (from date, to date, doc type, 8 range bounds, detail description, system, op code, 3 flags, article)
+-- from Mali's balance screen; (year, from date, to date, account of the level above) from Mali's drill-downs. Empty bounds are open.
+CREATE PROCEDURE A_BalAstShow @a1 nvarchar(200), @a2 nvarchar(200), @a3 nvarchar(200), @a4 nvarchar(200) = NULL, @a5 nvarchar(200) = NULL, @a6 nvarchar(200) = NULL,
+    @a7 nvarchar(200) = NULL, @a8 nvarchar(200) = NULL, @a9 nvarchar(200) = NULL, @a10 nvarchar(200) = NULL, @a11 nvarchar(200) = NULL, @a12 nvarchar(200) = NULL,
+    @a13 nvarchar(200) = NULL, @a14 nvarchar(200) = NULL, @a15 nvarchar(200) = NULL, @a16 nvarchar(200) = NULL, @a17 nvarchar(200) = NULL, @a18 nvarchar(200) = NULL
 AS
-SELECT CAST(0 AS bit) AS Sel, V.DetailAccCode AS AccCode, D.DetailAccDesc AS AccDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
-    CASE WHEN SUM(V.DebtPrice) > SUM(V.CredPrice) THEN SUM(V.DebtPrice) - SUM(V.CredPrice) ELSE 0 END AS RemainDebt,
-    CASE WHEN SUM(V.CredPrice) > SUM(V.DebtPrice) THEN SUM(V.CredPrice) - SUM(V.DebtPrice) ELSE 0 END AS RemainCred,
-    CASE WHEN SUM(V.DebtPrice) >= SUM(V.CredPrice) THEN N'بد' ELSE N'بس' END AS RS
-FROM A_vwAccItems V LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = V.DetailAccCode
-WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType <> 1 OR V.AlDocNo > 0) AND ISNULL(V.DetailAccCode, 0) > 0
-    AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
-    AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND V.DetailAccCode BETWEEN @FromDetail AND @ToDetail
-    AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
-GROUP BY V.DetailAccCode, D.DetailAccDesc
-ORDER BY V.DetailAccCode
+DECLARE @Y nvarchar(4), @FD int, @TD int, @DT int, @FT int, @TT int, @FA int, @TA int, @FC int, @TC int, @FDe int, @TDe int, @Art nvarchar(200), @Sys int, @Op int, @Parent int
+IF @a5 IS NULL
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
+END
+ELSE IF LEN(LTRIM(@a1)) = 8
+BEGIN
+    SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
+        @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
+        @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
+    SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
+    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
+END
+ELSE
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = CAST(@a4 AS int), @FT = CAST(NULLIF(@a5, '') AS int), @TT = CAST(NULLIF(@a6, '') AS int),
+        @FA = CAST(NULLIF(@a7, '') AS int), @TA = CAST(NULLIF(@a8, '') AS int), @FC = CAST(NULLIF(@a9, '') AS int), @TC = CAST(NULLIF(@a10, '') AS int),
+        @FDe = CAST(NULLIF(@a11, '') AS int), @TDe = CAST(NULLIF(@a12, '') AS int), @Art = ISNULL(@a13, ''), @Sys = CAST(NULLIF(@a14, '') AS int), @Op = CAST(NULLIF(@a15, '') AS int)
+END
+EXEC A_spBalance 2, @Y, @FD, @TD, @DT, ISNULL(@FT, 0), ISNULL(@TT, 2147483647), ISNULL(@FA, 0), ISNULL(@TA, 2147483647), ISNULL(@FC, 0), ISNULL(@TC, 2147483647),
+    ISNULL(@FDe, 0), ISNULL(@TDe, 2147483647), @Art, ISNULL(@Sys, -1), ISNULL(@Op, -1), @Parent
 GO
--- Trial balance, cost-centre level (the second detail account of a line; same parameters).
-CREATE PROCEDURE AF26_P1 @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int,
-    @FromCost int, @ToCost int, @FromDetail int, @ToDetail int, @ArticleDesc nvarchar(200), @SystemID int, @OpCode int, @p1 int, @p2 int, @p3 nvarchar(200)
+-- Trial balance, detail level. Its callers send three shapes: (year, from date, to date, doc type, 8 range bounds, description, system,
+-- op code, 2 flags, article) from RP; (from date, to date, doc type, 8 range bounds, detail description, system, op code, 3 flags, article)
+-- from Mali's balance screen; (year, from date, to date, account of the level above) from Mali's drill-downs. Empty bounds are open.
+CREATE PROCEDURE AF25_P1 @a1 nvarchar(200), @a2 nvarchar(200), @a3 nvarchar(200), @a4 nvarchar(200) = NULL, @a5 nvarchar(200) = NULL, @a6 nvarchar(200) = NULL,
+    @a7 nvarchar(200) = NULL, @a8 nvarchar(200) = NULL, @a9 nvarchar(200) = NULL, @a10 nvarchar(200) = NULL, @a11 nvarchar(200) = NULL, @a12 nvarchar(200) = NULL,
+    @a13 nvarchar(200) = NULL, @a14 nvarchar(200) = NULL, @a15 nvarchar(200) = NULL, @a16 nvarchar(200) = NULL, @a17 nvarchar(200) = NULL, @a18 nvarchar(200) = NULL
 AS
-SELECT CAST(0 AS bit) AS Sel, V.DetailAccCode2 AS AccCode, D.DetailAccDesc AS AccDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
-    CASE WHEN SUM(V.DebtPrice) > SUM(V.CredPrice) THEN SUM(V.DebtPrice) - SUM(V.CredPrice) ELSE 0 END AS RemainDebt,
-    CASE WHEN SUM(V.CredPrice) > SUM(V.DebtPrice) THEN SUM(V.CredPrice) - SUM(V.DebtPrice) ELSE 0 END AS RemainCred,
-    CASE WHEN SUM(V.DebtPrice) >= SUM(V.CredPrice) THEN N'بد' ELSE N'بس' END AS RS
-FROM A_vwAccItems V LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = V.DetailAccCode2
-WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType <> 1 OR V.AlDocNo > 0) AND ISNULL(V.DetailAccCode2, 0) > 0
-    AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
-    AND V.DetailAccCode2 BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
-    AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)
-GROUP BY V.DetailAccCode2, D.DetailAccDesc
-ORDER BY V.DetailAccCode2
+DECLARE @Y nvarchar(4), @FD int, @TD int, @DT int, @FT int, @TT int, @FA int, @TA int, @FC int, @TC int, @FDe int, @TDe int, @Art nvarchar(200), @Sys int, @Op int, @Parent int
+IF @a5 IS NULL
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
+END
+ELSE IF LEN(LTRIM(@a1)) = 8
+BEGIN
+    SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
+        @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
+        @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
+    SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
+    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
+END
+ELSE
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = CAST(@a4 AS int), @FT = CAST(NULLIF(@a5, '') AS int), @TT = CAST(NULLIF(@a6, '') AS int),
+        @FA = CAST(NULLIF(@a7, '') AS int), @TA = CAST(NULLIF(@a8, '') AS int), @FC = CAST(NULLIF(@a9, '') AS int), @TC = CAST(NULLIF(@a10, '') AS int),
+        @FDe = CAST(NULLIF(@a11, '') AS int), @TDe = CAST(NULLIF(@a12, '') AS int), @Art = ISNULL(@a13, ''), @Sys = CAST(NULLIF(@a14, '') AS int), @Op = CAST(NULLIF(@a15, '') AS int)
+END
+EXEC A_spBalance 3, @Y, @FD, @TD, @DT, ISNULL(@FT, 0), ISNULL(@TT, 2147483647), ISNULL(@FA, 0), ISNULL(@TA, 2147483647), ISNULL(@FC, 0), ISNULL(@TC, 2147483647),
+    ISNULL(@FDe, 0), ISNULL(@TDe, 2147483647), @Art, ISNULL(@Sys, -1), ISNULL(@Op, -1), @Parent
+GO
+-- Trial balance, cost-centre level. Its callers send three shapes: (year, from date, to date, doc type, 8 range bounds, description, system,
+-- op code, 2 flags, article) from RP; (from date, to date, doc type, 8 range bounds, detail description, system, op code, 3 flags, article)
+-- from Mali's balance screen; (year, from date, to date, account of the level above) from Mali's drill-downs. Empty bounds are open.
+CREATE PROCEDURE AF26_P1 @a1 nvarchar(200), @a2 nvarchar(200), @a3 nvarchar(200), @a4 nvarchar(200) = NULL, @a5 nvarchar(200) = NULL, @a6 nvarchar(200) = NULL,
+    @a7 nvarchar(200) = NULL, @a8 nvarchar(200) = NULL, @a9 nvarchar(200) = NULL, @a10 nvarchar(200) = NULL, @a11 nvarchar(200) = NULL, @a12 nvarchar(200) = NULL,
+    @a13 nvarchar(200) = NULL, @a14 nvarchar(200) = NULL, @a15 nvarchar(200) = NULL, @a16 nvarchar(200) = NULL, @a17 nvarchar(200) = NULL, @a18 nvarchar(200) = NULL
+AS
+DECLARE @Y nvarchar(4), @FD int, @TD int, @DT int, @FT int, @TT int, @FA int, @TA int, @FC int, @TC int, @FDe int, @TDe int, @Art nvarchar(200), @Sys int, @Op int, @Parent int
+IF @a5 IS NULL
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
+END
+ELSE IF LEN(LTRIM(@a1)) = 8
+BEGIN
+    SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
+        @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
+        @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
+    SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
+    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
+END
+ELSE
+BEGIN
+    SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = CAST(@a4 AS int), @FT = CAST(NULLIF(@a5, '') AS int), @TT = CAST(NULLIF(@a6, '') AS int),
+        @FA = CAST(NULLIF(@a7, '') AS int), @TA = CAST(NULLIF(@a8, '') AS int), @FC = CAST(NULLIF(@a9, '') AS int), @TC = CAST(NULLIF(@a10, '') AS int),
+        @FDe = CAST(NULLIF(@a11, '') AS int), @TDe = CAST(NULLIF(@a12, '') AS int), @Art = ISNULL(@a13, ''), @Sys = CAST(NULLIF(@a14, '') AS int), @Op = CAST(NULLIF(@a15, '') AS int)
+END
+EXEC A_spBalance 4, @Y, @FD, @TD, @DT, ISNULL(@FT, 0), ISNULL(@TT, 2147483647), ISNULL(@FA, 0), ISNULL(@TA, 2147483647), ISNULL(@FC, 0), ISNULL(@TC, 2147483647),
+    ISNULL(@FDe, 0), ISNULL(@TDe, 2147483647), @Art, ISNULL(@Sys, -1), ISNULL(@Op, -1), @Parent
 GO
 -- Ledger lines (frmAccObservView) for a date range and account ranges; @Update -1 takes every voucher, 0 the permanent ones only.
 -- @Level (1 general .. 4 cost centre) names the book; the ranges already hold it to its accounts.
