@@ -169,13 +169,12 @@ IF @a5 IS NULL
 BEGIN
     SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
 END
-ELSE IF LEN(LTRIM(@a1)) = 8
+ELSE IF LEN(LTRIM(@a1)) > 4
 BEGIN
     SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
         @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
         @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
     SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
-    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
 END
 ELSE
 BEGIN
@@ -198,13 +197,12 @@ IF @a5 IS NULL
 BEGIN
     SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
 END
-ELSE IF LEN(LTRIM(@a1)) = 8
+ELSE IF LEN(LTRIM(@a1)) > 4
 BEGIN
     SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
         @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
         @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
     SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
-    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
 END
 ELSE
 BEGIN
@@ -227,13 +225,12 @@ IF @a5 IS NULL
 BEGIN
     SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
 END
-ELSE IF LEN(LTRIM(@a1)) = 8
+ELSE IF LEN(LTRIM(@a1)) > 4
 BEGIN
     SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
         @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
         @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
     SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
-    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
 END
 ELSE
 BEGIN
@@ -256,13 +253,12 @@ IF @a5 IS NULL
 BEGIN
     SELECT @Y = @a1, @FD = CAST(@a2 AS int), @TD = CAST(@a3 AS int), @DT = -1, @Parent = CAST(@a4 AS int), @Art = '', @Sys = -1, @Op = -1
 END
-ELSE IF LEN(LTRIM(@a1)) = 8
+ELSE IF LEN(LTRIM(@a1)) > 4
 BEGIN
     SELECT @FD = CAST(@a1 AS int), @TD = CAST(@a2 AS int), @DT = CAST(@a3 AS int), @FT = CAST(NULLIF(@a4, '') AS int), @TT = CAST(NULLIF(@a5, '') AS int),
         @FA = CAST(NULLIF(@a6, '') AS int), @TA = CAST(NULLIF(@a7, '') AS int), @FC = CAST(NULLIF(@a8, '') AS int), @TC = CAST(NULLIF(@a9, '') AS int),
         @FDe = CAST(NULLIF(@a10, '') AS int), @TDe = CAST(NULLIF(@a11, '') AS int), @Sys = CAST(NULLIF(@a13, '') AS int), @Op = CAST(NULLIF(@a14, '') AS int), @Art = ISNULL(@a18, '')
     SELECT @Y = FinancYear FROM A_FinancYearInf WHERE @FD BETWEEN StartDate AND EndDate
-    IF @Y IS NULL SET @Y = LEFT(LTRIM(@a1), 4)
 END
 ELSE
 BEGIN
