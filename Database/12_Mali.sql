@@ -269,13 +269,14 @@ END
 EXEC A_spBalance 4, @Y, @FD, @TD, @DT, ISNULL(@FT, 0), ISNULL(@TT, 2147483647), ISNULL(@FA, 0), ISNULL(@TA, 2147483647), ISNULL(@FC, 0), ISNULL(@TC, 2147483647),
     ISNULL(@FDe, 0), ISNULL(@TDe, 2147483647), @Art, ISNULL(@Sys, -1), ISNULL(@Op, -1), @Parent
 GO
--- Ledger lines (frmAccObservView) for a date range and account ranges; @Update -1 takes every voucher, 0 the permanent ones only.
+-- Ledger lines (frmAccObservView) for a date range and account ranges; @Update -1 takes every voucher (DocNo the temporary number),
+-- 0 the permanent ones only (DocNo the permanent number), as the voucher form looks them up.
 -- @Level (1 general .. 4 cost centre) names the book; the ranges already hold it to its accounts.
 CREATE PROCEDURE AF15_P1 @SDate int, @EDate int, @Update int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int, @FromCost int, @ToCost int,
     @FromDetail int, @ToDetail int, @DetailDesc nvarchar(200), @SystemID int, @OpCode int, @FirstDoc int, @EndDoc int, @SodZian int, @Remain int,
     @ArticleDesc nvarchar(200), @Level int
 AS
-SELECT V.FinancYear, V.TempDocNo, CASE WHEN V.AlDocNo > 0 THEN V.AlDocNo ELSE V.TempDocNo END AS DocNo, D.strDocDate AS StrDocDate, V.DocDate,
+SELECT V.FinancYear, V.TempDocNo, CASE WHEN @Update = -1 THEN V.TempDocNo ELSE V.AlDocNo END AS DocNo, D.strDocDate AS StrDocDate, V.DocDate,
     V.TotalAccCode, V.AstAccCode, V.DetailAccCode, V.DetailAccCode2, V.ArticleDesc, V.DebtPrice, V.CredPrice
 FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear AND D.TempDocNo = V.TempDocNo
 WHERE V.DocDate BETWEEN @SDate AND @EDate AND (@Update = -1 OR V.AlDocNo > 0)
@@ -312,4 +313,13 @@ GO
 CREATE VIEW A_AccDocLastTotNo
 AS
 SELECT FinancYear, MAX(TotalDocNo) AS TotalDocNo FROM A_AccDocuments WHERE TotalDocNo > 0 GROUP BY FinancYear
+GO
+-- The journal (frmObsrvIntDaily): every line of the year's vouchers in a date range, voucher by voucher; @DocType -1 takes every voucher,
+-- otherwise the permanent ones. DocNo is the temporary number the journal opens the voucher by.
+CREATE PROCEDURE AF20_P1 @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int
+AS
+SELECT V.TempDocNo AS DocNo, V.AlDocNo, D.strDocDate AS StrDocDate, V.AstAccCode AS AccCode, A.AstAccDesc AS AccDesc, V.DetailAccCode, V.ArticleDesc, V.DebtPrice, V.CredPrice
+FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear AND D.TempDocNo = V.TempDocNo LEFT JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
+WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType = -1 OR V.AlDocNo > 0)
+ORDER BY V.DocDate, V.TempDocNo
 GO
