@@ -15,6 +15,7 @@ Friend Class frmAstTarazView
         txtDetailAccCode.Text = CStr(pDetailAccCode)
         txtdetailAccDesc.Text = pDetailAccDesc
         TotalAccCode_valid()
+        ShowDialog()
     End Sub
 
     Private Sub frmAstTarazView_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
@@ -151,7 +152,7 @@ Friend Class frmAstTarazView
         SumDebtPrice.Text = 0
         SumCredPrice.Text = 0
 
-        Do While Not dReader.Read
+        Do While dReader.Read
             SumDebtPrice.Text = SumDebtPrice.Text + Val(dReader.Item("DebtPrice"))
             SumCredPrice.Text = SumCredPrice.Text + Val(dReader.Item("CredPrice"))
         Loop
