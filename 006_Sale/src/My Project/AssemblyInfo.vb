@@ -2,3 +2,6 @@
 Imports System.Reflection
 <Assembly: AssemblyTitle("Sale")>
 <Assembly: AssemblyProduct("Sale")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("RP")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Mali")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
