@@ -196,6 +196,9 @@ namespace C1.Win.C1Input
     {
         public DropDownItem() { }
         public DropDownItem(string text) : base(text) { }
+        Enums.InputImageAlignment align = Enums.InputImageAlignment.MiddleCenter;
+        static readonly ContentAlignment[] aligns = { ContentAlignment.TopLeft, ContentAlignment.TopCenter, ContentAlignment.TopRight, ContentAlignment.MiddleLeft, ContentAlignment.MiddleCenter, ContentAlignment.MiddleRight, ContentAlignment.BottomLeft, ContentAlignment.BottomCenter, ContentAlignment.BottomRight, ContentAlignment.MiddleLeft, ContentAlignment.MiddleRight };
+        public new Enums.InputImageAlignment ImageAlign { get => align; set { align = value; base.ImageAlign = aligns[(int)value]; } }
     }
 
     // A button with a main action and a menu of items.
