@@ -132,7 +132,8 @@ namespace C1.Win.C1FlexGrid
             if (b >= 0)
             {
                 var dc = R.drv.Row.Table.Columns[b];
-                var v = Coerce(value, dc.DataType);
+                object v;
+                try { v = Coerce(value, dc.DataType); } catch (Exception) { if (coerce) return false; throw; }
                 binding = true;
                 try { R.drv.Row[b] = v ?? DBNull.Value; } finally { binding = false; }
             }
