@@ -33,19 +33,19 @@ CREATE TABLE P_Personel (
 GO
 CREATE TABLE P_PerPhoto (Pcode int NOT NULL PRIMARY KEY, Photo image NULL)
 GO
-CREATE TABLE P_PerEdu (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, idGradCode int NULL, idGradField int NULL, School nvarchar(100) NULL, EndDate nvarchar(10) NULL, Avrg float NULL)
+CREATE TABLE P_PerEdu (Pcode int NOT NULL, Roww int NOT NULL, Doc int NULL, EduField int NULL, InstName nvarchar(100) NULL, City nvarchar(50) NULL, EDateStr nvarchar(10) NULL, Avg float NULL)
 GO
-CREATE TABLE P_PerDepend (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Fname nvarchar(50) NULL, Lname nvarchar(80) NULL, IdNo nvarchar(20) NULL, Bdate nvarchar(10) NULL, Relation nvarchar(20) NULL, NationalID nvarchar(20) NULL)
+CREATE TABLE P_PerDepend (Pcode int NOT NULL, Roww int NOT NULL, FName nvarchar(50) NULL, LName nvarchar(80) NULL, Job nvarchar(50) NULL, BDateStr nvarchar(10) NULL, Relation nvarchar(20) NULL, Position nvarchar(50) NULL)
 GO
-CREATE TABLE P_PerAward (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, AwardType nvarchar(20) NULL, AwardDesc nvarchar(200) NULL, AwardDate nvarchar(10) NULL)
+CREATE TABLE P_PerAward (Pcode int NOT NULL, Roww int NOT NULL, Typee nvarchar(20) NULL, DateStr nvarchar(10) NULL, Actor nvarchar(100) NULL, Descr nvarchar(250) NULL)
 GO
-CREATE TABLE P_PerAbility (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Ability nvarchar(200) NULL, AbilityLevel nvarchar(50) NULL)
+CREATE TABLE P_PerAbility (Pcode int NOT NULL, Roww int NOT NULL, Title nvarchar(100) NULL, Ability nvarchar(100) NULL, Descr nvarchar(250) NULL)
 GO
-CREATE TABLE P_PerLang (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Lang nvarchar(50) NULL, ReadLevel nvarchar(20) NULL, WriteLevel nvarchar(20) NULL, SpeakLevel nvarchar(20) NULL)
+CREATE TABLE P_PerLang (Pcode int NOT NULL, Roww int NOT NULL, Lang nvarchar(50) NULL, Reading nvarchar(20) NULL, Writing nvarchar(20) NULL, Conv nvarchar(20) NULL)
 GO
-CREATE TABLE P_PerWork (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Company nvarchar(100) NULL, Post nvarchar(100) NULL, FromDate nvarchar(10) NULL, ToDate nvarchar(10) NULL, LeaveCause nvarchar(200) NULL)
+CREATE TABLE P_PerWork (Pcode int NOT NULL, Roww int NOT NULL, Company nvarchar(100) NULL, Position nvarchar(100) NULL, Manager nvarchar(100) NULL, City nvarchar(50) NULL, Phone nvarchar(30) NULL, FDateStr nvarchar(10) NULL, TDateStr nvarchar(10) NULL, Salary float NULL, LeaveStr nvarchar(200) NULL)
 GO
-CREATE TABLE P_PerTrain (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Pcode int NOT NULL, Course nvarchar(100) NULL, Institute nvarchar(100) NULL, Hours int NULL, EndDate nvarchar(10) NULL)
+CREATE TABLE P_PerTrain (Pcode int NOT NULL, Roww int NOT NULL, TrainDesc nvarchar(100) NULL, Trainer nvarchar(100) NULL, TrainTime nvarchar(20) NULL, FDateStr nvarchar(10) NULL, TDateStr nvarchar(10) NULL, Result nvarchar(100) NULL)
 GO
 -- One list per BaseType (PP_Public.BaseKindType): 2 order types, 3 leave causes, 4 jobs, 7 certificates, 9 banks, 14 grades, 15 study fields, 16 service routes, 21 shifts, 22 posts...
 CREATE TABLE P_Base (
@@ -68,7 +68,7 @@ CREATE TABLE P_Constant (
     IsAdvandeMakeDoc bit NULL, DayOfBuyWork float NULL, DocAutoFlag bit NULL, DocDateDay int NULL, GiftPayType smallint NULL,
     IsOverLaw bit NULL, KarAst int NULL, Lunch float NULL, defLunch float NULL, MarideBonAmnt float NULL, MinDayBonAmnt float NULL,
     ShiftType smallint NULL, SinglBonAmnt float NULL, SinglFood float NULL, SuportFood float NULL, TraficAmnt float NULL,
-    TrainBoxPrcnt float NULL, VacTime float NULL
+    TrainBoxPrcnt float NULL, VacTime float NULL, NCTraficCode int NULL, NCLunchCode int NULL, NcDefLunchCode int NULL, NcDefWash int NULL, LastMonth int NULL
 )
 GO
 CREATE TABLE P_SalDesc (
@@ -76,6 +76,11 @@ CREATE TABLE P_SalDesc (
     saldesc5 nvarchar(50) NULL, saldesc6 nvarchar(50) NULL, saldesc7 nvarchar(50) NULL, saldesc8 nvarchar(50) NULL,
     saldesc9 nvarchar(50) NULL, saldesc10 nvarchar(50) NULL, saldesc11 nvarchar(50) NULL, saldesc12 nvarchar(50) NULL
 )
+GO
+-- 1 marks a fixed (continuous) salary item; frmSalaryOrder colours its caption.
+CREATE TABLE P_SalFix (Sal1 smallint NOT NULL DEFAULT 0, Sal2 smallint NOT NULL DEFAULT 0, Sal3 smallint NOT NULL DEFAULT 0, Sal4 smallint NOT NULL DEFAULT 0,
+    Sal5 smallint NOT NULL DEFAULT 0, Sal6 smallint NOT NULL DEFAULT 0, Sal7 smallint NOT NULL DEFAULT 0, Sal8 smallint NOT NULL DEFAULT 0,
+    Sal9 smallint NOT NULL DEFAULT 0, Sal10 smallint NOT NULL DEFAULT 0, Sal11 smallint NOT NULL DEFAULT 0, Sal12 smallint NOT NULL DEFAULT 0)
 GO
 CREATE TABLE P_CostAstGroup (AstGroupCode int NOT NULL PRIMARY KEY, AstGroupDesc nvarchar(200) NULL)
 GO
@@ -165,14 +170,29 @@ CREATE VIEW P_vwSOLPRS AS
 SELECT O.*, P.Fname, P.Lname, P.idLeaveCause FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode
 WHERE O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = O.Pcode)
 GO
+-- Exist = 1 marks a stored row (frmP_Advance updates it instead of inserting).
 CREATE VIEW P_vwAdvance_v1 AS
-SELECT A.Pcode, P.Fname + ' ' + P.Lname AS PName, A.Yeeaar, A.Moonth, A.Advance, A.AstAccCred, A.DetailAccCred, A.DocNo FROM P_Advance A JOIN P_Personel P ON A.Pcode = P.Pcode
+SELECT A.Pcode, P.Fname + ' ' + P.Lname AS PName, A.DocNo, A.Advance, 0 AS Chg, 1 AS Exist, A.Yeeaar, A.Moonth, A.AstAccCred, A.DetailAccCred FROM P_Advance A JOIN P_Personel P ON A.Pcode = P.Pcode
+GO
+CREATE VIEW P_vwInsurTable AS
+SELECT T.Yeeaar, ISNULL(T.InsurTypeDesk, I.InsurDesc) AS InsurDesc, T.InsurType, T.EmpIns, T.BossIns, T.IdelIns, T.InsInCome FROM P_InsurTable T LEFT JOIN P_InsurType I ON T.InsurType = I.InsurType
 GO
 CREATE VIEW P_PGift_v1 AS
 SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
 GO
 CREATE VIEW prs_grFish AS
 SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
+GO
+-- Order print (frmSalaryOrder): final orders (QR9_003) and drafts (QR90_03) with the person, unit, job, post and order type.
+CREATE VIEW QR9_003 AS
+SELECT O.*, P.Fname, P.Lname, P.Pname, P.NationalID, P.IdNo, P.EmployDatestr, C.DepDesc, J.BaseDesc AS JobDesc, T.BaseDesc AS PostDesc, K.BaseDesc AS OrderTypeDesc
+FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode LEFT JOIN P_Chart C ON C.DepId = O.DepId
+LEFT JOIN P_Base J ON J.idBase = O.idJobCode LEFT JOIN P_Base T ON T.idBase = O.idPost LEFT JOIN P_Base K ON K.idBase = O.idOrderType
+GO
+CREATE VIEW QR90_03 AS
+SELECT O.*, P.Fname, P.Lname, P.Pname, P.NationalID, P.IdNo, P.EmployDatestr, C.DepDesc, J.BaseDesc AS JobDesc, T.BaseDesc AS PostDesc, K.BaseDesc AS OrderTypeDesc
+FROM P_PreSalaryOrder O JOIN P_Personel P ON O.Pcode = P.Pcode LEFT JOIN P_Chart C ON C.DepId = O.DepId
+LEFT JOIN P_Base J ON J.idBase = O.idJobCode LEFT JOIN P_Base T ON T.idBase = O.idPost LEFT JOIN P_Base K ON K.idBase = O.idOrderType
 GO
 -- The month to calculate: the one after P_CalcMonth; the year is NULL while it has no work records.
 CREATE VIEW PF40_V1 AS
@@ -186,6 +206,85 @@ AS
 RETURN (SELECT A.Pcode, P.Fname, P.Lname FROM P_Action A JOIN P_Personel P ON A.Pcode = P.Pcode
         WHERE A.Yeeaar = @Y AND A.Moonth = @M AND P.idLeaveCause IS NULL
           AND NOT EXISTS (SELECT 1 FROM P_SalaryOrderLast O WHERE O.Pcode = A.Pcode AND O.CalcYear * 100 + O.CalcMonth <= @Y * 100 + @M))
+GO
+-- Active staff for the person lists of the non-continuous screens (first row "all" is added by the form).
+CREATE PROCEDURE P_spPersonel_All
+AS
+SELECT Pcode, Lname, Fname FROM P_Personel WHERE idLeaveCause IS NULL ORDER BY Pcode
+GO
+-- One row per active person and item of the kind asked for, with the month's stored amount; newFlag = 1 where none is stored.
+CREATE PROCEDURE P_spNCPayDef @Y int, @M int, @PDType int, @PDCode int = NULL, @Pcode int = NULL, @Exist int = 0
+AS
+SELECT P.Pcode AS PCode, P.Fname + ' ' + P.Lname AS PName, N.InAmount, D.PDDesc, N.DescR, D.PDType, D.PDCode, 0 AS changed,
+       CASE WHEN N.PCode IS NULL THEN 1 ELSE 0 END AS newFlag
+FROM P_Personel P
+JOIN P_NcPayDefId D ON D.PDType = @PDType AND (@PDCode IS NULL OR D.PDCode = @PDCode)
+LEFT JOIN P_NCPayDef N ON N.PCode = P.Pcode AND N.Yeeaar = @Y AND N.Moonth = @M AND N.PDType = D.PDType AND N.PDCode = D.PDCode
+WHERE P.idLeaveCause IS NULL AND (@Pcode IS NULL OR P.Pcode = @Pcode) AND (@Exist = 0 OR N.PCode IS NOT NULL)
+ORDER BY P.Pcode, D.PDCode
+GO
+-- Standing claims and debts in frmP_NCPDUsual's column order.
+CREATE VIEW P_vwNCPDUsual AS
+SELECT U.PCode, P.Fname + ' ' + P.Lname AS FullName, U.InAmount, U.PDType, U.PDCode, 0 AS changed, 0 AS newFlag, U.totAmount, U.totPay, U.ActiveFlag, U.idNC,
+       D.PDDesc, D.PayType, U.payDate AS PayDate, U.strPayDate, U.Desc1, U.Desc2, U.BossAmount, U.CalcYear, U.CalcMonth
+FROM P_NCPayDefUsual U JOIN P_Personel P ON U.PCode = P.Pcode JOIN P_NcPayDefId D ON D.PDType = U.PDType AND D.PDCode = U.PDCode
+GO
+-- The month's advance: @Percent of the fixed pay of the order in force, for active staff taking advances (IsAdvance = 1);
+-- with @AfterLoan the month's instalments (P_NCPayDefUsual, deductions) are taken off first.
+CREATE PROCEDURE PF75_P1 @Y int, @M int, @Ast int, @Detail int, @Percent float, @AfterLoan int
+AS
+BEGIN
+    DELETE FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M
+    INSERT INTO P_Advance (Yeeaar, Moonth, Pcode, Advance, AstAccCred, DetailAccCred)
+    SELECT @Y, @M, P.Pcode,
+           ROUND((ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0)) * @Percent / 100
+                 - CASE WHEN @AfterLoan = 1 THEN ISNULL((SELECT SUM(U.InAmount) FROM P_NCPayDefUsual U WHERE U.PCode = P.Pcode AND U.PDType = 0 AND U.ActiveFlag = 1), 0) ELSE 0 END, 0),
+           NULLIF(@Ast, 0), NULLIF(@Detail, 0)
+    FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
+    WHERE P.idLeaveCause IS NULL AND P.IsAdvance = 1
+      AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode AND L.CalcYear * 100 + L.CalcMonth <= @Y * 100 + @M)
+    DELETE FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M AND Advance <= 0
+    SELECT COUNT(*) AS Cnt FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M
+END
+GO
+-- Annual bonus: @Basis 0 = base pay (Sal1), otherwise the whole fixed pay; days worked in the year (from P_Fish, or
+-- from the hire date when @DayBasis > 0) over 365 of twice the monthly pay, capped at @Max; tax on the part above @TaxFree.
+CREATE PROCEDURE P_GI_002 @Y int, @M int, @Max float, @TaxFree float, @Round int, @Basis int, @DayBasis int, @Stored int
+AS
+BEGIN
+    DELETE FROM P_PGift WHERE Yeeaar = @Y
+    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, ActDay, FixSalary)
+    SELECT @Y, @M, P.Pcode,
+           CASE WHEN @DayBasis = 0 THEN ISNULL((SELECT SUM(F.WorkDays) FROM P_Fish F WHERE F.Pcode = P.Pcode AND F.Yeeaar = @Y), 0) ELSE 365 END,
+           CASE WHEN @Basis = 0 THEN ISNULL(O.Sal1, 0) ELSE ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0) END
+    FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
+    WHERE P.idLeaveCause IS NULL AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
+    UPDATE P_PGift SET ActDay = CASE WHEN ActDay > 365 THEN 365 ELSE ActDay END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Gift3 = FixSalary * 2 * ActDay / 365 WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Gift3 = CASE WHEN @Max > 0 AND Gift3 > @Max THEN @Max ELSE Gift3 END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Gift3 = CASE WHEN @Round = 1 THEN ROUND(Gift3, -3) ELSE ROUND(Gift3, 0) END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET NTax = CASE WHEN Gift3 < @TaxFree THEN Gift3 ELSE @TaxFree END WHERE Yeeaar = @Y
+    UPDATE P_PGift SET Tax = ROUND((Gift3 - NTax) * 0.10, 0) WHERE Yeeaar = @Y
+    UPDATE P_PGift SET GiftPay = Gift3 - Tax WHERE Yeeaar = @Y
+END
+GO
+CREATE PROCEDURE P_DelGift @Y int, @M int
+AS
+DELETE FROM P_PGift WHERE Yeeaar = @Y AND Moonth = @M
+GO
+-- Severance for the month: one month's fixed pay per year of service (days of service from the hire date, or to @EndDate when @EndType = 1),
+-- for staff of employment type @EmpType (-1 = all).
+CREATE PROCEDURE P_BuyCostCalc @Y int, @M int, @EndType int, @EndDate int, @EmpType int
+AS
+BEGIN
+    DELETE FROM P_BuyCost WHERE Yeeaar = @Y AND Moonth = @M
+    INSERT INTO P_BuyCost (Yeeaar, Moonth, Pcode, ActDay, FixSalary, EndType)
+    SELECT @Y, @M, P.Pcode, ISNULL(P.TotalWork, 0) / 7.334 - ISNULL(P.totalBuyWork, 0), ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0), @EndType
+    FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
+    WHERE P.idLeaveCause IS NULL AND (@EmpType < 0 OR P.EmpType = @EmpType)
+      AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
+    UPDATE P_BuyCost SET CostAmount = ROUND(FixSalary * ActDay / 365, 0) WHERE Yeeaar = @Y AND Moonth = @M
+END
 GO
 CREATE PROCEDURE SaveImage @PCode int, @Photo image, @UpdateFlag bit
 AS
@@ -265,10 +364,16 @@ FROM P_SalaryOrderLast O JOIN P_Personel P ON O.Pcode = P.Pcode
 WHERE NOT EXISTS (SELECT 1 FROM P_Fish F WHERE F.OrderId = O.OrderId)
 GO
 INSERT INTO P_CalcMonth (Yeeaar, Moonth) VALUES (1404, 12)
-INSERT INTO P_Constant (CYear, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto)
-VALUES (1405, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'')
+INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto,
+    AdvancePercent, IsAdvandeMakeDoc, IsAdvanceAfterLoan, DocAutoFlag, IsOverLaw, GiftPayType, ShiftType, Lunch, defLunch, TraficAmnt, DayOfBuyWork, DocDateDay)
+VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'', 30, 0, 0, 0, 0, 0, 0, 0, 0, 0, 30, 30)
+-- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart).
+INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 2, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, 1, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
+INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
 INSERT INTO P_InsurType (InsurType, InsurDesc, EmpIns, BossIns, IdelIns, InsInCome) VALUES (0, N'تامين اجتماعي', 7, 20, 3, 0)
 INSERT INTO P_InsurBranch (BranchCode, BranchDesc, InsurType) VALUES (1, N'شعبه مركزي', 0)
 INSERT INTO P_TaxBranch (BranchCode, BranchDesc, TaxType) VALUES (1, N'حوزه مركزي', 0)
