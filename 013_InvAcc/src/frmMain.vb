@@ -68,14 +68,14 @@ Public Class frmMain
 3|گزارش قيمت تمام شده استاندارد|InvAcc|InvAcc.frmStandardFeeRep|
 3|وضعيت كالا|InvAcc|InvAcc.frmGoodStock|
 3|مرور اسناد|InvAcc|InvAcc.frmDataView|OutCall(0,False)
-3|مرور رسيدها|InvAcc|InvAcc.frmDataView|OutCall(1,False)
-3|مرور حواله ها|InvAcc|InvAcc.frmDataView|OutCall(2,False)
+3|مرور رسيدها|InvAcc|InvAcc.frmDataView|OutCall(1,False,False,,,GV.RDType = 1)
+3|مرور حواله ها|InvAcc|InvAcc.frmDataView|OutCall(2,False,False,,,GV.RDType = 2)
 3|مرور مبناها|InvAcc|InvAcc.frmDataView|OutCall(3,False)
 3|مرور فاكتورها|InvAcc|InvAcc.frmDataView|OutCall(4,False)
 3|مرور تغيير وضعيتها|InvAcc|InvAcc.frmDataView|OutCall(5,False)
 3|انتقال اطلاعات خرید و فروش|InvAcc|InvAcc.frmMakeMaliatKSDisk|
 3|انتخاب سال مالي فعال سيستم|InvAcc|InvAcc.frmFinancYearSelect|
-3|انتخاب نوع چاپ|InvAcc|InvAcc.frmChangeCurDate|
+3|تغيير تاريخ جاري|InvAcc|InvAcc.frmChangeCurDate|
 3|تبديل تاريخ|InvAcc|InvAcc.frmDateConvertor|
 5|تولید کد کالا براساس ویژگی ها|Inv|Inv.FrmGoodGen|
 5|انتخاب حساب|Inv|Inv.frmAccSrch|
@@ -100,7 +100,7 @@ Public Class frmMain
 1|انتقال اطلاعات فایل وزارت بهداشت|Sale|Sale.frmImportfdo|
 1|اطلاعات تکمیلی شعب|Sale|Sale.frmInvPer|outcall(2)
 1|ساخت ديسك وزارتخانه|Sale|Sale.frmMakeFDODisk|
-1|Form2|Sale|Sale.frmPersonelSets|
+1|تخصيص پرسنل به مجموعه ها|Sale|Sale.frmPersonelSets|
 1|معرفي مجموعه ها|Sale|Sale.frmSetIntroduction|
 1|فرم قيمت گذاري جديد|Sale|Sale.frmUnitPricing|
 1|پورسانت ویزیتورها|Sale|Sale.frmVisPorsant|
@@ -177,7 +177,12 @@ Public Class frmMain
 8|انواع حكم|Salary|Salary.frmBases|PP_Public.BaseKind=2
 8|شناسايي مشاغل|Salary|Salary.frmBases|PP_Public.BaseKind=4
 8|بانكها|Salary|Salary.frmBases|PP_Public.BaseKind=9
-8|انواع مدارك تحصيلي|Salary|Salary.frmBases|PP_Public.BaseKind=14
+8|شناسايي واحدها|Salary|Salary.frmBases|PP_Public.BaseKind=1
+8|علل انفصال|Salary|Salary.frmBases|PP_Public.BaseKind=3
+8|شناسايي مراكز هزينه|Salary|Salary.frmBases|PP_Public.BaseKind=5
+8|وضعيت نظام وظيفه|Salary|Salary.frmBases|PP_Public.BaseKind=6
+8|انواع مدارك تحصيلي|Salary|Salary.frmBases|PP_Public.BaseKind=7
+8|رده استخدامي|Salary|Salary.frmBases|PP_Public.BaseKind=14
 8|رشته هاى تحصيلى|Salary|Salary.frmBases|PP_Public.BaseKind=15
 8|مسير سرويس|Salary|Salary.frmBases|PP_Public.BaseKind=16
 8|شيفت|Salary|Salary.frmBases|PP_Public.BaseKind=21
@@ -226,6 +231,9 @@ Public Class frmMain
 8|ديسك بانك ملي|Salary|Salary.frmMakeBankDisk|outcal(1,1)
 8|ديسك بانك تجارت|Salary|Salary.frmMakeBankDisk|outcal(1,2)
 8|ديسك بانك ملت|Salary|Salary.frmMakeBankDisk|outcal(1,3)
+8|ديسك بانك ملي - اقلام غيرمستمر|Salary|Salary.frmMakeBankDisk|outcal(2,1)
+8|ديسك بانك تجارت - اقلام غيرمستمر|Salary|Salary.frmMakeBankDisk|outcal(2,2)
+8|ديسك بانك ملت - اقلام غيرمستمر|Salary|Salary.frmMakeBankDisk|outcal(2,3)
 8|ساخت دیسک مالیات|Salary|Salary.frmMakeMaliatDisk|
 8|جدول تسهيم اسناد|Salary|Salary.frmDocTashim|
 8|جستجوي كد پرسنلي|Salary|Salary.PcodeHelp|
