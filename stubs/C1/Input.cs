@@ -128,10 +128,10 @@ namespace C1.Win.C1Input
             set { this.value = value; edited = false; ShowValue(); ValueChanged?.Invoke(this, EventArgs.Empty); }
         }
         protected override void OnTextChanged(EventArgs e) { if (!setting) edited = true; base.OnTextChanged(e); }
-        protected override void OnValidated(EventArgs e)
+        protected override void OnLeave(EventArgs e)
         {
             if (edited) { var old = value; var v = Value; ShowValue(); if (!Equals(old, v)) ValueChanged?.Invoke(this, EventArgs.Empty); }
-            base.OnValidated(e);
+            base.OnLeave(e);
         }
         public bool ValueIsDbNull => Value == null || Value is DBNull;
         public void UpdateValueWithCurrentText() { value = ParseText(Text); edited = false; }
@@ -169,7 +169,6 @@ namespace C1.Win.C1Input
             if (!char.IsControl(e.KeyChar) && !char.IsDigit(e.KeyChar) && e.KeyChar != '-' && e.KeyChar.ToString() != sep && e.KeyChar != '.') e.Handled = true;
             base.OnKeyPress(e);
         }
-        protected override void OnLeave(EventArgs e) { var v = Value; if (!(v is DBNull)) Value = v; base.OnLeave(e); }
     }
 
     public class C1DateEdit : C1TextBox
