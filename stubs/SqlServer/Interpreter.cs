@@ -1161,6 +1161,7 @@ class Engine
         }
         var q = tr.Query(t, a, b);
         string sql = q.Sql;
+        if (first.IsOp("(")) sql = "SELECT * FROM " + sql; // (SELECT ...) ORDER BY ...: SQLite takes no query in parentheses at the top
         if (first.Is("INSERT") && !t[a + 1].Is("INTO")) sql = "INSERT INTO" + sql[6..];
         if (first.Is("DELETE") && !t[a + 1].Is("FROM")) sql = "DELETE FROM" + sql[6..];
         if (q.Into != null)
@@ -1535,7 +1536,7 @@ class Parser
 
     int End(int p, string first)
     {
-        int d = 0, cd = 0; bool sawSet = false, sawSel = false;
+        int d = t[p].IsOp("(") ? 1 : 0, cd = 0; bool sawSet = false, sawSel = false;
         for (int j = p + 1; j < t.Count; j++)
         {
             var x = t[j];
