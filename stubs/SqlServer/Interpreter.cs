@@ -276,6 +276,7 @@ class Engine
         if (m.Contains("UNIQUE constraint failed")) return new SqlError(2627, $"Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object 'dbo.{Tail("failed:").Split('.')[0]}'.");
         if (m.Contains("NOT NULL constraint failed")) { var x = Tail("failed:").Split('.'); return new SqlError(515, $"Cannot insert the value NULL into column '{x[^1]}', table '{x[0]}'; column does not allow nulls. INSERT fails."); }
         if (m.Contains("FOREIGN KEY constraint failed")) return new SqlError(547, "The statement conflicted with a FOREIGN KEY constraint.");
+        if (m.Contains("no such table: tsql_udf") && System.Text.RegularExpressions.Regex.Match(sql, @"(?:FROM|JOIN|APPLY)\s+tsql_udf\('([^']+)'", System.Text.RegularExpressions.RegexOptions.IgnoreCase) is { Success: true } fm) return new SqlError(208, $"Invalid object name 'dbo.{fm.Groups[1].Value}'.");
         if (m.Contains("no such table:")) return new SqlError(208, $"Invalid object name '{Tail("no such table:")}'.");
         if (m.Contains("no such column:")) return new SqlError(207, $"Invalid column name '{Tail("no such column:")}'.");
         if (m.Contains("no such function:")) return new SqlError(195, $"'{Tail("no such function:")}' is not a recognized built-in function name.");
