@@ -287,6 +287,11 @@ namespace C1.Win.C1Input
         internal C1DropDownControl ownerControl;
         public DropDownForm() { ShowInTaskbar = false; KeyPreview = true; StartPosition = FormStartPosition.Manual; MinimizeBox = false; MaximizeBox = false; }
         public C1DropDownControl OwnerControl => ownerControl;
+        public new BorderStyle BorderStyle
+        {
+            get => FormBorderStyle == FormBorderStyle.None ? BorderStyle.None : FormBorderStyle == FormBorderStyle.FixedSingle ? BorderStyle.FixedSingle : BorderStyle.Fixed3D;
+            set => FormBorderStyle = value == BorderStyle.None ? FormBorderStyle.None : value == BorderStyle.FixedSingle ? FormBorderStyle.FixedSingle : FormBorderStyle.Fixed3D;
+        }
         public DropDownFormOptionsFlags Options { get; set; }
         public Control FocusControl { get; set; }
         public event EventHandler PostChanges;

@@ -232,6 +232,7 @@ namespace C1.Win.C1Ribbon
 
     public class C1RibbonForm : Form
     {
+        public System.Drawing.Font CaptionFont { get; set; }
         public VisualStyle VisualStyle { get; set; }
         public VisualStyle VisualStyleHolder { get; set; }
     }

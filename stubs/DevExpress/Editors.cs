@@ -123,9 +123,10 @@ namespace DevExpress.XtraEditors
     }
 
     // A panel that a PopupContainerEdit shows as its drop-down.
-    public class PopupContainerControl : Panel
+    public class PopupContainerControl : Panel, ISupportInitialize
     {
         public PopupContainerControl() { Visible = false; }
+        public void BeginInit() { } public void EndInit() { }
         public PopupContainerEdit OwnerEdit { get; internal set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();

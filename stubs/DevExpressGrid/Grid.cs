@@ -186,6 +186,7 @@ namespace DevExpress.XtraGrid
         public GridControl Grid { get => grid; set { grid = value; if (value != null) { value.Dock = DockStyle.Fill; Panel1.Controls.Add(value); Panel2Collapsed = true; } } }
         public void Initialize() { }
         public void BeginInit() { } public void EndInit() { }
+        public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
     }
 
     public enum SummaryMode { AllRows, Selection, Mixed }
@@ -263,4 +264,11 @@ namespace DevExpress.XtraGrid
     {
         public GridGroupSummaryItem Add(SummaryItemType type, string field, GridColumn col, string format) { var i = new GridGroupSummaryItem(type, field, col, format); Add(i); return i; }
     }
+}
+
+// The caption appearance the designers set on a GridSplitContainer's panels (held, not drawn).
+public static class GridSplitPanelAppearance
+{
+    static readonly System.Runtime.CompilerServices.ConditionalWeakTable<System.Windows.Forms.SplitterPanel, DevExpress.Utils.AppearanceObject> held = new System.Runtime.CompilerServices.ConditionalWeakTable<System.Windows.Forms.SplitterPanel, DevExpress.Utils.AppearanceObject>();
+    public static DevExpress.Utils.AppearanceObject AppearanceCaption(this System.Windows.Forms.SplitterPanel p) => held.GetValue(p, _ => new DevExpress.Utils.AppearanceObject());
 }
