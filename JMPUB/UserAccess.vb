@@ -38,3 +38,8 @@ Public Module UserAccess
         Return Not IsDBNull(V) AndAlso Val(If(TypeOf V Is Boolean, CInt(V) * -1, V).ToString) <> 0
     End Function
 End Module
+
+' Operation codes of rights that callers name (the accounting documents screen checks 4116 in the financial system).
+Public Enum AccessDomains
+    AccDocuments = 4116
+End Enum
