@@ -82,7 +82,29 @@ static class Lexer
             }
             r.Add(t);
         }
-        return MergeNames(r);
+        return Compound(MergeNames(r));
+    }
+
+    static readonly HashSet<string> EndWords = new(StringComparer.OrdinalIgnoreCase) { "WHERE", "FROM", "SELECT", "UPDATE", "INSERT", "DELETE", "SET", "IF", "ELSE", "BEGIN", "END", "DECLARE", "EXEC", "EXECUTE", "RETURN", "WHILE", "PRINT", "OUTPUT" };
+    // x += e (and -=, *=, /=) becomes x = x + (e), up to the next top-level comma or clause.
+    static List<Tok> Compound(List<Tok> ts)
+    {
+        for (int i = 1; i < ts.Count; i++)
+        {
+            if (ts[i].K != K.Op || ts[i].V is not ("+=" or "-=" or "*=" or "/=")) continue;
+            int e = i + 1, depth = 0;
+            for (; e < ts.Count; e++)
+            {
+                var x = ts[e];
+                if (x.IsOp("(")) depth++; else if (x.IsOp(")")) { if (depth == 0) break; depth--; }
+                else if (depth == 0 && (x.IsOp(",") || x.IsOp(";") || (x.K == K.Word && EndWords.Contains(x.V)))) break;
+            }
+            string op = ts[i].V[..1];
+            ts.Insert(e, new Tok { K = K.Op, V = ")", Line = ts[i].Line });
+            ts[i] = new Tok { K = K.Op, V = "=", Line = ts[i].Line };
+            ts.InsertRange(i + 1, new[] { ts[i - 1], new Tok { K = K.Op, V = op, Line = ts[i].Line }, new Tok { K = K.Op, V = "(", Line = ts[i].Line } });
+        }
+        return ts;
     }
 
     // a.b.c, a..c and t.* become one Name token.
@@ -394,6 +416,7 @@ class Translator
         cast = weak = null;
         string fn = name.Last;
         var args = Args(kids);
+        if (name.K != K.Name && eng.RoutineKind(fn) is "IF" or "TF") return Quote(eng.Materialize(fn, args.Select(a => Emit(a, false)).ToList(), cur));
         if (name.K == K.Name && name.Parts.Count >= 2)
         {
             var kind = eng.RoutineKind(fn);
