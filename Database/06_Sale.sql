@@ -83,24 +83,29 @@ CREATE TABLE A_AccSubGroup (
 )
 GO
 -- AccNature: 0, 1 or 2 as the three nature buttons of frmModTotalAcc.
+IF OBJECT_ID('A_TotalAccIdent') IS NULL
 CREATE TABLE A_TotalAccIdent (
     TotalAccCode int NOT NULL PRIMARY KEY,
     TotalAccDesc nvarchar(200) NOT NULL,
     SubGrpCode int NULL,
-    AccNature smallint NULL
+    AccNature smallint NULL DEFAULT 0
 )
 GO
 -- AccCondition 0..3: 0 = a detail account is required at that level (stored inverted by frmModAstAcc).
+IF OBJECT_ID('A_AstAccIdent') IS NULL
 CREATE TABLE A_AstAccIdent (
     AstAccCode int NOT NULL PRIMARY KEY,
     AstAccDesc nvarchar(200) NOT NULL,
     TotalAccCode int NULL,
     GovCoBudgetMap int NULL,
-    AccCondition smallint NULL,
-    AutoDocFlag bit NULL,
-    AccCondition2 smallint NULL,
-    AccCondition3 smallint NULL
+    AccCondition smallint NULL DEFAULT 0,
+    AutoDocFlag bit NULL DEFAULT 0,
+    AccCondition2 smallint NULL DEFAULT 0,
+    AccCondition3 smallint NULL DEFAULT 0
 )
+GO
+IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'A_AstAccIdent' AND COLUMN_NAME = 'GovCoBudgetMap')
+ALTER TABLE A_AstAccIdent ADD GovCoBudgetMap int NULL
 GO
 -- Grids take these columns by name (fgAccTotal, fgAccDetails).
 CREATE VIEW A_vwTotalAccIdent
