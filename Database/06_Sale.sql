@@ -6,6 +6,15 @@ CREATE TABLE S_CompanySets (
     IntroductionDate nvarchar(10) NULL
 )
 GO
+-- Groups of detail accounts (customers), a tree by parentId; A_DetailAccIdent.GroupId points here.
+IF OBJECT_ID('A_detailGroup') IS NULL
+CREATE TABLE A_detailGroup (
+    groupId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    groupCode int NOT NULL,
+    groupName nvarchar(200) NULL,
+    parentId int NULL
+)
+GO
 -- Fee of a good for a detail group (A_detailGroup.GroupId) from an executive date on.
 CREATE TABLE G_DetailGroupGoodFee (
     groupId int NOT NULL,
@@ -28,6 +37,14 @@ LEFT JOIN G_DetailGroupGoodFee F ON F.groupId = DG.GroupId AND F.GoodCode = G.Go
      AND F.ExecutivDate = (SELECT MAX(X.ExecutivDate) FROM G_DetailGroupGoodFee X WHERE X.groupId = DG.GroupId AND X.GoodCode = G.GoodCode)
 WHERE DG.groupCode = @GroupCode AND (@CatCode = 0 OR G.CatCode = @CatCode)
 ORDER BY G.CatCode, G.GoodCode
+GO
+-- The price list already saved for the detail group with code @GroupCode on date @StrDate (none: a new list may be saved).
+CREATE PROCEDURE dbo.sal_spLetInsert @GroupCode int, @StrDate nvarchar(10)
+AS
+SELECT F.groupId, F.GoodCode, F.Fee
+FROM G_DetailGroupGoodFee F
+JOIN A_detailGroup DG ON DG.GroupId = F.groupId
+WHERE DG.groupCode = @GroupCode AND F.strExecutivDate = @StrDate
 GO
 -- The saved price lists: one row per detail group and executive date.
 CREATE PROCEDURE dbo.sal_vuUnitPricingDetail
