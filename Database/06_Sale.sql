@@ -124,6 +124,18 @@ GO
 IF NOT EXISTS (SELECT * FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = 'A_AstAccIdent' AND COLUMN_NAME = 'GovCoBudgetMap')
 ALTER TABLE A_AstAccIdent ADD GovCoBudgetMap int NULL
 GO
+-- A first chart of accounts: frmAccTree loads only when every level has a row.
+INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 1, N'دارايي هاي جاري', 1 WHERE NOT EXISTS (SELECT 1 FROM A_AccGroup WHERE GrpCode = 1)
+INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 6, N'درآمدها', 2 WHERE NOT EXISTS (SELECT 1 FROM A_AccGroup WHERE GrpCode = 6)
+INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 11, N'دارايي هاي جاري', 1 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 11)
+INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 61, N'درآمد عملياتي', 6 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 61)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 111, N'موجودي نقد', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 111)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 113, N'حسابهاي دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 113)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 611, N'فروش', 61, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 611)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) SELECT 11101, N'صندوق', 111 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11101)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) SELECT 11301, N'حسابهاي دريافتني تجاري', 113 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11301)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) SELECT 61101, N'فروش كالا', 611 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 61101)
+GO
 -- Grids take these columns by name (fgAccTotal, fgAccDetails).
 CREATE VIEW A_vwTotalAccIdent
 AS
