@@ -44,3 +44,51 @@ CREATE TABLE I_GoodSource (
     PrepareDif float NULL
 )
 GO
+-- Requests (base documents, TypeNo 1805 customer request, 1801 approved request) written by frmGRDBchildGrid and 013's base screens; rows keyed by TypeNo, FinancYear, RDBaseNo.
+IF OBJECT_ID('GRDBHeader') IS NULL
+CREATE TABLE GRDBHeader (
+    idGRDB int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    RDBaseNo int NOT NULL,
+    BaseDate int NULL,
+    StrDate nvarchar(10) NULL,
+    DetailCode1 int NULL,
+    DetailCode2 int NULL,
+    InvCode smallint NULL,
+    UserCode int NULL,
+    TGCode int NULL,
+    SerialNo nvarchar(50) NULL,
+    Description nvarchar(500) NULL,
+    Margin float NULL,
+    CompFlag bit NOT NULL DEFAULT 0,
+    UNIQUE (TypeNo, FinancYear, RDBaseNo)
+)
+GO
+IF OBJECT_ID('GoodRDBase') IS NULL
+CREATE TABLE GoodRDBase (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    RDBaseNo int NOT NULL,
+    ItemRow int NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    Amount float NULL,
+    SecondAmount float NULL,
+    Fee float NULL,
+    ItemDesc1 nvarchar(200) NULL,
+    ItemDesc2 nvarchar(200) NULL,
+    ItemDesc5 nvarchar(200) NULL,
+    RowDesc nvarchar(500) NULL
+)
+GO
+-- Request rows with their header and good (frmFactAuto shows them per idGRDB).
+CREATE VIEW GoodRDBaseV
+AS
+SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, T.TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
+       B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc
+FROM GoodRDBase B
+JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo
+LEFT JOIN Good G ON G.GoodCode = B.GoodCode
+LEFT JOIN BaseType T ON T.TypeNo = B.TypeNo
+GO

@@ -162,3 +162,97 @@ CREATE VIEW Z_AccSrch_v4
 AS
 SELECT AstAccCode AS Code, AstAccDesc AS Dsc, TotalAccCode AS Parent FROM A_AstAccIdent
 GO
+-- Invoices (TypeNo 12 sale, 13 sale return) and their rows; Fact_ref ties an invoice to the request it was issued from.
+IF OBJECT_ID('Fact') IS NULL
+CREATE TABLE Fact (
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    FactNo int NOT NULL,
+    FactDate int NULL,
+    StrDate nvarchar(10) NULL,
+    DetailCode1 int NULL,
+    DetailCode2 int NULL,
+    InvCode smallint NULL,
+    FactPrice float NOT NULL DEFAULT 0,
+    MainCredit float NULL,
+    creditDays int NULL,
+    FactSign smallint NOT NULL DEFAULT 1,
+    Margin float NULL,
+    InDelayFact nvarchar(50) NULL,
+    AwardFlag bit NOT NULL DEFAULT 0,
+    Description nvarchar(500) NULL,
+    UserCode int NULL,
+    SysCode smallint NULL,
+    PrintCount int NOT NULL DEFAULT 0,
+    idGRDB int NULL,
+    PRIMARY KEY (TypeNo, FinancYear, FactNo)
+)
+GO
+IF OBJECT_ID('FactItem1') IS NULL
+CREATE TABLE FactItem1 (
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    FactNo int NOT NULL,
+    FactRowId int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    Amount float NULL,
+    SecondAmount float NULL,
+    Fee float NULL,
+    Price float NULL,
+    TotPrice float NULL,
+    RowDesc nvarchar(500) NULL,
+    PRIMARY KEY (TypeNo, FinancYear, FactNo, FactRowId)
+)
+GO
+IF OBJECT_ID('Fact_ref') IS NULL
+CREATE TABLE Fact_ref (
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    FactNo int NOT NULL,
+    idGRDB int NOT NULL,
+    PRIMARY KEY (TypeNo, FinancYear, FactNo)
+)
+GO
+-- Issues the sale invoice (TypeNo 12) of approved request @idGRDB (frmFactAuto, one call per row): header from the request, one row per request row
+-- priced at the customer's detail-group fee (G_DetailGroupGoodFee, latest on or before @CurDate) or the good's sale fee, plus @Margin percent.
+-- @FNo 0 takes the next number of the year. A request already issued raises an error (the caller shows it on the row).
+CREATE PROCEDURE dbo.I_spDRFactInsert @idGRDB int, @SysCode smallint, @UserCode int, @InDelayFact nvarchar(50), @CurDate int, @Margin float, @Award bit, @FNo int, @RNo int, @JNo int
+AS
+BEGIN
+    DECLARE @FinancYear nvarchar(4), @FactNo int
+    SELECT @FinancYear = FinancYear FROM GRDBHeader WHERE idGRDB = @idGRDB
+    IF @FinancYear IS NULL
+    BEGIN
+        RAISERROR('درخواست يافت نشد', 16, 1)
+        RETURN -2
+    END
+    IF EXISTS (SELECT 1 FROM Fact_ref WHERE idGRDB = @idGRDB)
+    BEGIN
+        RAISERROR('براي اين درخواست قبلا فاکتور صادر شده است', 16, 1)
+        RETURN -2
+    END
+    SET @FactNo = @FNo
+    IF ISNULL(@FactNo, 0) = 0
+        SELECT @FactNo = ISNULL(MAX(FactNo), 0) + 1 FROM Fact WHERE TypeNo = 12 AND FinancYear = @FinancYear
+    INSERT INTO FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, SecondAmount, Fee, Price, TotPrice, RowDesc)
+    SELECT 12, @FinancYear, @FactNo, ISNULL(B.ItemRow, B.Id), B.GoodCode, B.Amount, B.SecondAmount,
+           ISNULL((SELECT F.Fee FROM G_DetailGroupGoodFee F JOIN A_DetailAccIdent D ON D.GroupId = F.groupId
+                   WHERE D.DetailAccCode = H.DetailCode1 AND F.GoodCode = B.GoodCode
+                     AND F.ExecutivDate = (SELECT MAX(X.ExecutivDate) FROM G_DetailGroupGoodFee X WHERE X.groupId = F.groupId AND X.GoodCode = F.GoodCode AND X.ExecutivDate <= @CurDate)),
+                  ISNULL(G.SaleFee, 0)) * (1 + ISNULL(@Margin, 0) / 100.0),
+           NULL, NULL, B.RowDesc
+    FROM GoodRDBase B
+    JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo
+    LEFT JOIN Good G ON G.GoodCode = B.GoodCode
+    WHERE H.idGRDB = @idGRDB
+    UPDATE FactItem1 SET Price = ISNULL(Amount, 0) * ISNULL(Fee, 0), TotPrice = ISNULL(Amount, 0) * ISNULL(Fee, 0)
+    WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
+    INSERT INTO Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice, FactSign, Margin, InDelayFact, AwardFlag, Description, UserCode, SysCode, idGRDB)
+    SELECT 12, @FinancYear, @FactNo, @CurDate, dbo.NtoD(@CurDate), H.DetailCode1, H.DetailCode2, H.InvCode,
+           ISNULL((SELECT SUM(TotPrice) FROM FactItem1 WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo), 0), 1, @Margin, @InDelayFact, @Award, H.Description, @UserCode, @SysCode, @idGRDB
+    FROM GRDBHeader H WHERE H.idGRDB = @idGRDB
+    INSERT INTO Fact_ref (TypeNo, FinancYear, FactNo, idGRDB) VALUES (12, @FinancYear, @FactNo, @idGRDB)
+    UPDATE GRDBHeader SET CompFlag = 1 WHERE idGRDB = @idGRDB
+    RETURN 0
+END
+GO
