@@ -82,13 +82,20 @@ CREATE TABLE GoodRDBase (
     RowDesc nvarchar(500) NULL
 )
 GO
+-- Name of a base type (BaseType is made by a later script, so views reach it through this function).
+CREATE FUNCTION dbo.G_fnBaseTypeDsc (@TypeNo smallint)
+RETURNS nvarchar(50)
+AS
+BEGIN
+    RETURN (SELECT TypeDsc FROM BaseType WHERE TypeNo = @TypeNo)
+END
+GO
 -- Request rows with their header and good (frmFactAuto shows them per idGRDB).
 CREATE VIEW GoodRDBaseV
 AS
-SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, T.TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
+SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, dbo.G_fnBaseTypeDsc(B.TypeNo) AS TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
        B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc
 FROM GoodRDBase B
 JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo
 LEFT JOIN Good G ON G.GoodCode = B.GoodCode
-LEFT JOIN BaseType T ON T.TypeNo = B.TypeNo
 GO

@@ -256,3 +256,26 @@ BEGIN
     RETURN 0
 END
 GO
+-- Request rows of year @FinancYear in branch @InvCode (0 = all), one per good, in the columns of the search grid; Price/Pfprice at the customer's
+-- detail-group fee on @CurDate (else the good's sale fee). The caller filters on BaseType, dates, details and CompFlag.
+CREATE FUNCTION dbo.SRCH_CustomBaseSearch_nested (@FinancYear nvarchar(4), @CurDate int, @InvCode int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT H.idGRDB AS IdGRDB, H.TypeNo AS BaseType, H.FinancYear AS BaseYear, H.RDBaseNo AS BaseNo, H.InvCode, H.SerialNo, H.BaseDate, H.StrDate AS strBaseDate,
+       H.DetailCode1, D1.DetailAccDesc AS DetailDesc1, H.DetailCode2, D2.DetailAccDesc AS DetailDesc2, H.Margin, H.UserCode, H.Description, H.CompFlag,
+       NULL AS BBaseYear, NULL AS BBaseNo, NULL AS Desc3, NULL AS FBDetailCode1, NULL AS FBDetailCode2, NULL AS SBDetailCode1, NULL AS SBDetailCode2,
+       B.Id AS BaseItemID, B.ItemRow, B.GoodCode, G.GoodName, G.CountUnit, G.SecondUnit, G.UnitsRatio, B.Amount, B.SecondAmount, B.RowDesc,
+       NULL AS BatchYear, NULL AS BatchNo, NULL AS Stock, P.Fee, ISNULL(B.Amount, 0) * ISNULL(P.Fee, 0) AS Price, ISNULL(B.Amount, 0) * ISNULL(P.Fee, 0) AS RemPrice,
+       ISNULL(B.Amount, 0) * ISNULL(P.Fee, 0) AS Pfprice, NULL AS GCCount, NULL AS GACount, NULL AS GARPrice
+FROM GRDBHeader H
+JOIN GoodRDBase B ON B.TypeNo = H.TypeNo AND B.FinancYear = H.FinancYear AND B.RDBaseNo = H.RDBaseNo
+LEFT JOIN Good G ON G.GoodCode = B.GoodCode
+LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = H.DetailCode1
+LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = H.DetailCode2
+LEFT JOIN (SELECT D.DetailAccCode, F.GoodCode, F.Fee FROM G_DetailGroupGoodFee F JOIN A_DetailAccIdent D ON D.GroupId = F.groupId
+           WHERE F.ExecutivDate = (SELECT MAX(X.ExecutivDate) FROM G_DetailGroupGoodFee X WHERE X.groupId = F.groupId AND X.GoodCode = F.GoodCode AND X.ExecutivDate <= @CurDate)) P
+       ON P.DetailAccCode = H.DetailCode1 AND P.GoodCode = B.GoodCode
+WHERE H.FinancYear = @FinancYear AND (ISNULL(@InvCode, 0) = 0 OR H.InvCode = @InvCode)
+)
+GO
