@@ -90,12 +90,38 @@ BEGIN
     RETURN (SELECT TypeDsc FROM BaseType WHERE TypeNo = @TypeNo)
 END
 GO
--- Request rows with their header and good (frmFactAuto shows them per idGRDB).
+-- Request rows with their header and good (frmFactAuto shows them per idGRDB); CompAmount: what receipts/deliveries have already moved against the row.
 CREATE VIEW GoodRDBaseV
 AS
 SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, dbo.G_fnBaseTypeDsc(B.TypeNo) AS TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
+       H.BaseDate, H.StrDate, H.CompFlag, ISNULL((SELECT SUM(D.Amount) FROM GoodRecDlv D WHERE D.BaseItemID = B.Id), 0) AS CompAmount,
        B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc
 FROM GoodRDBase B
 JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo
 LEFT JOIN Good G ON G.GoodCode = B.GoodCode
+GO
+-- Effect of a base type on the logical stock (BaseType.LogicStock: +1 expected in, -1 promised out, 0 none).
+CREATE FUNCTION dbo.G_fnBaseTypeLogic (@TypeNo smallint)
+RETURNS smallint
+AS
+BEGIN
+    RETURN (SELECT ISNULL(LogicStock, 0) FROM BaseType WHERE TypeNo = @TypeNo)
+END
+GO
+-- frmLogicalStock: per good (code like @GoodCode), the stock of the year holding @TillDate beside the logical stock, which adds the open
+-- (not completed) base rows dated before @TillDate by their type's LogicStock sign; @OnlyDiff = 1 keeps the goods where the two differ.
+CREATE PROCEDURE dbo.I_SpLogicalStock @TillDate int, @GoodCode nvarchar(30), @OnlyDiff int
+AS
+SELECT GoodCode, GoodName, Stock, AddAmount, SubAmount, Stock + AddAmount - SubAmount AS LogicalStock
+FROM (SELECT G.GoodCode, G.GoodName,
+             ISNULL((SELECT SUM(S.Stock) FROM GoodStock S JOIN A_FinancYearInf Y ON Y.FinancYear = S.FinancYear
+                     WHERE S.GoodCode = G.GoodCode AND @TillDate BETWEEN Y.StartDate AND Y.EndDate), 0) AS Stock,
+             ISNULL((SELECT SUM(V.Amount - V.CompAmount) FROM GoodRDBaseV V WHERE V.GoodCode = G.GoodCode AND V.CompFlag = 0 AND V.BaseDate < @TillDate
+                     AND dbo.G_fnBaseTypeLogic(V.TypeNo) = 1), 0) AS AddAmount,
+             ISNULL((SELECT SUM(V.Amount - V.CompAmount) FROM GoodRDBaseV V WHERE V.GoodCode = G.GoodCode AND V.CompFlag = 0 AND V.BaseDate < @TillDate
+                     AND dbo.G_fnBaseTypeLogic(V.TypeNo) = -1), 0) AS SubAmount
+      FROM Good G
+      WHERE G.GoodCode LIKE ISNULL(@GoodCode, '') + '%') X
+WHERE @OnlyDiff = 0 OR AddAmount <> SubAmount
+ORDER BY GoodCode
 GO
