@@ -90,11 +90,19 @@ BEGIN
     RETURN (SELECT TypeDsc FROM BaseType WHERE TypeNo = @TypeNo)
 END
 GO
+-- What receipt/delivery lines (GoodRecDlv, made by a later script) have moved against base row @Id.
+CREATE FUNCTION dbo.G_fnBaseItemComp (@Id int)
+RETURNS float
+AS
+BEGIN
+    RETURN (SELECT ISNULL(SUM(Amount), 0) FROM GoodRecDlv WHERE BaseItemID = @Id)
+END
+GO
 -- Request rows with their header and good (frmFactAuto shows them per idGRDB); CompAmount: what receipts/deliveries have already moved against the row.
 CREATE VIEW GoodRDBaseV
 AS
 SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, dbo.G_fnBaseTypeDsc(B.TypeNo) AS TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
-       H.BaseDate, H.StrDate, H.CompFlag, ISNULL((SELECT SUM(D.Amount) FROM GoodRecDlv D WHERE D.BaseItemID = B.Id), 0) AS CompAmount,
+       H.BaseDate, H.StrDate, H.CompFlag, dbo.G_fnBaseItemComp(B.Id) AS CompAmount,
        B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc
 FROM GoodRDBase B
 JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo
@@ -124,4 +132,17 @@ FROM (SELECT G.GoodCode, G.GoodName,
       WHERE G.GoodCode LIKE ISNULL(@GoodCode, '') + '%') X
 WHERE @OnlyDiff = 0 OR AddAmount <> SubAmount
 ORDER BY GoodCode
+GO
+-- frmStockMod: rebuilds the stock of year @FinancYear (one warehouse when @InvCode is given) from its receipt (RDType 1) and delivery lines.
+CREATE PROCEDURE dbo.imu_spUpdateGoodStock @FinancYear nvarchar(4), @InvCode int = NULL
+AS
+BEGIN
+    DELETE FROM GoodStock WHERE FinancYear = @FinancYear AND (@InvCode IS NULL OR InvCode = @InvCode)
+    INSERT INTO GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock, SecondStock)
+    SELECT h.FinancYear, h.InvCode, d.GoodCode, ISNULL(d.BatchNo, 0), ISNULL(d.BatchYear, h.FinancYear),
+           SUM(CASE WHEN h.RDType = 1 THEN d.Amount ELSE -d.Amount END), SUM(CASE WHEN h.RDType = 1 THEN ISNULL(d.SecondAmount, 0) ELSE -ISNULL(d.SecondAmount, 0) END)
+    FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+    WHERE h.FinancYear = @FinancYear AND (@InvCode IS NULL OR h.InvCode = @InvCode)
+    GROUP BY h.FinancYear, h.InvCode, d.GoodCode, ISNULL(d.BatchNo, 0), ISNULL(d.BatchYear, h.FinancYear)
+END
 GO
