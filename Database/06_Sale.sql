@@ -279,3 +279,11 @@ LEFT JOIN (SELECT D.DetailAccCode, F.GoodCode, F.Fee FROM G_DetailGroupGoodFee F
 WHERE H.FinancYear = @FinancYear AND (ISNULL(@InvCode, 0) = 0 OR H.InvCode = @InvCode)
 )
 GO
+-- Invoices with the request type they were issued from (BTypeNo) and their price less returns (FactpriceB, none recorded here) for frmFactCreditDays.
+CREATE VIEW F_vwFactPriceRem
+AS
+SELECT F.TypeNo, F.FinancYear, F.FactNo, F.FactDate, F.StrDate, F.DetailCode1, F.DetailCode2, F.InvCode, F.FactPrice, 0 AS FactpriceB, F.FactPrice AS RemPrice,
+       ISNULL(F.MainCredit, 0) AS MainCredit, F.creditDays, F.idGRDB, H.TypeNo AS BTypeNo, H.FinancYear AS BaseYear, H.RDBaseNo AS BaseNo
+FROM Fact F
+LEFT JOIN GRDBHeader H ON H.idGRDB = F.idGRDB
+GO
