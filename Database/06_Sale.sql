@@ -287,3 +287,13 @@ SELECT F.TypeNo, F.FinancYear, F.FactNo, F.FactDate, F.StrDate, F.DetailCode1, F
 FROM Fact F
 LEFT JOIN GRDBHeader H ON H.idGRDB = F.idGRDB
 GO
+-- The detail-account classes each user type may see per system (customer lists of frmFactCreditDays, frmVisPorsant).
+IF OBJECT_ID('I_UserTypeDetailClassAllow') IS NULL
+CREATE TABLE I_UserTypeDetailClassAllow (
+    SysCode smallint NOT NULL,
+    UserTypeCode smallint NOT NULL,
+    ClassCode int NOT NULL,
+    AllowFlag bit NOT NULL DEFAULT 0,
+    PRIMARY KEY (SysCode, UserTypeCode, ClassCode)
+)
+GO
