@@ -297,3 +297,19 @@ CREATE TABLE I_UserTypeDetailClassAllow (
     PRIMARY KEY (SysCode, UserTypeCode, ClassCode)
 )
 GO
+-- People of a customer company (013 frmCompanyPersonels) and the customer set they belong to (frmPersonelSets).
+IF OBJECT_ID('CompanyPersonels') IS NULL
+CREATE TABLE CompanyPersonels (
+    PersonID int NOT NULL PRIMARY KEY,
+    CompanyCode int NULL,
+    LName nvarchar(200) NULL,
+    Position nvarchar(100) NULL,
+    [Date] nvarchar(10) NULL,
+    Credit float NULL,
+    SetID int NULL
+)
+GO
+CREATE VIEW vwCompanyPersonels
+AS
+SELECT PersonID, CompanyCode, LName, Position, Credit AS CaseCredit, [Date], SetID FROM CompanyPersonels
+GO
