@@ -480,7 +480,7 @@ Public Module Pub1
         total = 1
     End Enum
     Public Enum enuSRCH_Type
-        AutoSrchVchr = 1
+        AutoSrchVchr = 4
         BaseInv = 2
         BaseSearch = 3
         enuBase = 4

@@ -52,6 +52,12 @@ namespace C1.Win.C1FlexGrid
         {
             if (!added && rc is Row && row >= rows.Count) { row = rows.Count - 1; rowSel = row; }
             if (!added && rc is Column && col >= cols.Count) { col = cols.Count - 1; colSel = col; }
+            if (added) CursorToData();
+        }
+        // Rows that arrive in an empty grid put the cursor on the first data cell, as the grid does.
+        internal void CursorToData()
+        {
+            if (rows != null && cols != null && row < 0 && rows.Count > rows.Fixed && cols.Count > cols.Fixed) { row = rowSel = rows.Fixed; col = colSel = cols.Fixed; }
         }
         internal int RowTop(int r) { Arrange(); var l = lRows.FirstOrDefault(a => a[0] == r); return l == null ? -1 : l[1]; }
         internal int ColLeft(int c) { Arrange(); var l = lCols.FirstOrDefault(a => a[0] == c); return l == null ? -1 : l[1]; }
@@ -236,6 +242,7 @@ namespace C1.Win.C1FlexGrid
                 LeaveCell?.Invoke(this, EventArgs.Empty);
             }
             row = r1; col = c1; rowSel = r2; colSel = c2;
+            if (cursor && dataSource is BindingSource bs && row >= rows.Fixed && rows[row].drv is DataRowView drv && bs.IndexOf(drv) is int at && at >= 0) bs.Position = at;
             if (show && row >= 0 && col >= 0) ShowCell(row, col);
             Invalidate();
             if (cursor) { RowColChange?.Invoke(this, EventArgs.Empty); EnterCell?.Invoke(this, EventArgs.Empty); AfterRowColChange?.Invoke(this, new RangeEventArgs(old, nw)); }

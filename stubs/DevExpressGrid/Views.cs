@@ -206,9 +206,9 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (list != null && Columns.Count == 0 && OptionsBehavior.AutoPopulateColumns) PopulateColumns();
                 BuildRows();
                 if (beforeItem != null && list != null) { int h = rows.IndexOf(list.IndexOf(beforeItem)); if (h >= 0) focused = h; }
+                SyncGrid();
             }
             finally { syncing = false; }
-            SyncGrid();
             if (focused != before) FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(before, focused));
         }
         void BuildRows()
@@ -297,7 +297,7 @@ namespace DevExpress.XtraGrid.Views.Base
         object ListValue(int listIndex, string field, GridColumn c)
         {
             if (list == null || listIndex < 0 || listIndex >= list.Count) return null;
-            var item = list[listIndex]; var p = c != null && c.UnboundType != UnboundColumnType.Bound ? null : Prop(field);
+            var item = list[listIndex]; var p = Prop(field); // a field of the data wins over UnboundType, as in the grid
             if (p != null) { try { return p.GetValue(item); } catch (Exception) { return null; } }
             if (c == null) return null;
             unbound.TryGetValue(Key(item), out var d); object v = null; d?.TryGetValue(field, out v);
@@ -371,7 +371,7 @@ namespace DevExpress.XtraGrid.Views.Base
         public void SetRowCellValue(int h, GridColumn c, object value)
         {
             int i = ListIndex(h); if (i < 0 || c == null) return;
-            var item = list[i]; var p = c.UnboundType != UnboundColumnType.Bound ? null : Prop(c.FieldName);
+            var item = list[i]; var p = Prop(c.FieldName);
             busy = true;
             try
             {
