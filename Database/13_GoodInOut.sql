@@ -217,7 +217,7 @@ CREATE VIEW I_vwGRDRet
 AS
 SELECT v.RD_UID, v.idRD, v.RDType, v.FinancYear, v.InvCode, v.RDNo, v.BaseTypeNo, v.BaseYear, v.BaseNo, v.BaseItemRow, v.GoodCode, v.GoodName,
     v.BatchNo, v.BatchYear, b.batchDsc AS BatchDsc, s.Stock, v.SecondAmount, v.SecondUnit, v.Amount, v.CountUnit, v.Fee, v.Price, v.UnitsRatio,
-    v.ProdGoodCode, v.ProdBatchNo, v.ProdBatchYear, v.LcnCodeS AS LcnCode, v.LcnCodeS AS LcnCodeChap, v.RowDesc, v.BaseItemID, v.ItemRow,
+    v.ProdGoodCode, v.ProdBatchNo, v.ProdBatchYear, v.LcnCodeS, v.LcnCodeS AS LcnCodeChap, v.RowDesc, v.BaseItemID, v.ItemRow,
     v.IdBaseRD, v.GoodCode AS MainGoodCode, v.LcnID
 FROM GoodRecDlvV v
 LEFT JOIN G_GoodBatch b ON b.FinancYear = v.BatchYear AND b.GoodCode = v.GoodCode AND b.BatchNo = v.BatchNo

@@ -342,7 +342,7 @@ EmptyCheckExit:
             Exit Sub
         End If
 
-        If Not oldTypeNo = Val(dcmTypeNo.SelectedValue) And rsCurRecDlvType.Rows(0)("BaseFlag") Then
+        If Not oldTypeNo = Val(dcmTypeNo.SelectedValue) Then
             rsCurRecDlvType = UseX("GoodRDType_V", "RDType = " & varRdType & " AND RecDlvType = " & pRecDlvType, Nothing, "", 0, 200, False, 3600)
 
             If rsCurRecDlvType.Rows.Count = 0 Then

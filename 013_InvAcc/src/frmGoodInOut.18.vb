@@ -125,7 +125,7 @@ Partial Public Class frmGoodInOut
         For RowCount = 1 To vsfGoodList.Rows - 1
             With vsfGoodList
 
-                If Trim(.Item(RowCount, 5)) <> "" Then
+                If Trim(.Item(RowCount, 5)) <> "" And rsCurRecDlvType.Rows(0)("BaseFlag") Then
 
                     Strsql = IIf(rsCurRecDlvType.Rows(0)("BaseTypeClass") = 3, "SELECT  BaseDate FROM G_GRD_vwBase WHERE Id =" & .Item(RowCount, 24), "SELECT  RDDate AS BaseDate FROM  G_GRD_vwBaseRD  WHERE RD_UID =" & .Item(RowCount, 26))
                     rsBaseDate = SelectX(Strsql, Nothing, "", True, 0, 200, False, False, 3600)
