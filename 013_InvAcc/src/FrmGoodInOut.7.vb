@@ -405,7 +405,7 @@ EmptyCheckExit:
             Exit Sub
         End If
         Select Case NewState
-            Case enmScreenState.ssFilter
+            Case enmScreenState.ssFilter, enmScreenState.Load
                 GroupEnaDisa(Me, "List", True, "")
                 tlbMain.Enabled = True
 
