@@ -317,3 +317,10 @@ BEGIN
     RETURN 0
 END
 GO
+-- Transport details of a delivery (frmTransInfo); the caller names the voucher by number, year and warehouse.
+CREATE PROCEDURE I_spDRTransInfo @Driver nvarchar(100), @BarNo nvarchar(50), @Cost float, @Distance int, @Machine nvarchar(100), @Plak nvarchar(50),
+    @RDNo int, @FinancYear nvarchar(4), @InvCode int, @RDType smallint = 2
+AS
+UPDATE GoodRecDlvH SET Driver = @Driver, BarNo = @BarNo, Cost = @Cost, Distance = @Distance, Machine = @Machine, Plak = @Plak
+WHERE RDType = @RDType AND RDNo = @RDNo AND FinancYear = @FinancYear AND InvCode = @InvCode
+GO
