@@ -324,3 +324,11 @@ AS
 UPDATE GoodRecDlvH SET Driver = @Driver, BarNo = @BarNo, Cost = @Cost, Distance = @Distance, Machine = @Machine, Plak = @Plak
 WHERE RDType = @RDType AND RDNo = @RDNo AND FinancYear = @FinancYear AND InvCode = @InvCode
 GO
+-- Vouchers made on the lines of another voucher (its lines' IdBaseRD): such a base voucher may not be changed or deleted.
+CREATE VIEW I_vwDlvRecCheck
+AS
+SELECT DISTINCT b.RDType, b.FinancYear, b.RDNo, b.InvCode, c.RDType AS DRType, c.FinancYear AS DRFinancYear, c.RDNo AS DRNo, c.InvCode AS DRInvCode, i.InvName AS DRInvName
+FROM GoodRecDlv b
+JOIN GoodRecDlv c ON c.idBaseRD = b.RD_UID AND c.idRD <> b.idRD
+LEFT JOIN Inventory i ON i.InvCode = c.InvCode
+GO
