@@ -217,7 +217,7 @@ CREATE VIEW I_vwGRDRet
 AS
 SELECT v.RD_UID, v.idRD, v.RDType, v.FinancYear, v.InvCode, v.RDNo, v.BaseTypeNo, v.BaseYear, v.BaseNo, v.BaseItemRow, v.GoodCode, v.GoodName,
     v.BatchNo, v.BatchYear, b.batchDsc AS BatchDsc, s.Stock, v.SecondAmount, v.SecondUnit, v.Amount, v.CountUnit, v.Fee, v.Price, v.UnitsRatio,
-    v.ProdGoodCode, v.ProdBatchNo, v.ProdBatchYear, v.LcnCodeS AS LcnCode, v.LcnCodeS AS LcnCodeChap, v.RowDesc, v.BaseItemID, v.ItemRow,
+    v.ProdGoodCode, v.ProdBatchNo, v.ProdBatchYear, v.LcnCodeS, v.LcnCodeS AS LcnCodeChap, v.RowDesc, v.BaseItemID, v.ItemRow,
     v.IdBaseRD, v.GoodCode AS MainGoodCode, v.LcnID
 FROM GoodRecDlvV v
 LEFT JOIN G_GoodBatch b ON b.FinancYear = v.BatchYear AND b.GoodCode = v.GoodCode AND b.BatchNo = v.BatchNo
@@ -316,4 +316,19 @@ BEGIN
     DELETE FROM GoodRecDlvH WHERE idRD = @idRD
     RETURN 0
 END
+GO
+-- Transport details of a delivery (frmTransInfo); the caller names the voucher by number, year and warehouse.
+CREATE PROCEDURE I_spDRTransInfo @Driver nvarchar(100), @BarNo nvarchar(50), @Cost float, @Distance int, @Machine nvarchar(100), @Plak nvarchar(50),
+    @RDNo int, @FinancYear nvarchar(4), @InvCode int, @RDType smallint = 2
+AS
+UPDATE GoodRecDlvH SET Driver = @Driver, BarNo = @BarNo, Cost = @Cost, Distance = @Distance, Machine = @Machine, Plak = @Plak
+WHERE RDType = @RDType AND RDNo = @RDNo AND FinancYear = @FinancYear AND InvCode = @InvCode
+GO
+-- Vouchers made on the lines of another voucher (its lines' IdBaseRD): such a base voucher may not be changed or deleted.
+CREATE VIEW I_vwDlvRecCheck
+AS
+SELECT DISTINCT b.RDType, b.FinancYear, b.RDNo, b.InvCode, c.RDType AS DRType, c.FinancYear AS DRFinancYear, c.RDNo AS DRNo, c.InvCode AS DRInvCode, i.InvName AS DRInvName
+FROM GoodRecDlv b
+JOIN GoodRecDlv c ON c.idBaseRD = b.RD_UID AND c.idRD <> b.idRD
+LEFT JOIN Inventory i ON i.InvCode = c.InvCode
 GO
