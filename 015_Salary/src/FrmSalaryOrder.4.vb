@@ -232,7 +232,7 @@ Partial Friend Class frmSalaryOrder
             If KeyCode = System.Windows.Forms.Keys.F2 Then
                 ' The search form returns its choice through Dsc_Srch. An fvpCode of 0 means
                 ' nothing was picked, so the field is left unchanged.
-                frmDescSearch.outcall(11, "")
+                Call (New frmDescSearch).outcall(11, "")
                 If Dsc_Srch.fvpCode = 0 Then Exit Sub
                 CostCode.Text = Dsc_Srch.fvpCode
                 CostDesc.Text = Dsc_Srch.fvpDesc
@@ -252,7 +252,7 @@ Partial Friend Class frmSalaryOrder
         Else
 
             If KeyCode = System.Windows.Forms.Keys.F2 Then
-                frmDescSearch.outcall(12, "")
+                Call (New frmDescSearch).outcall(12, "")
                 If Dsc_Srch.fvpCode = 0 Then Exit Sub
                 JobCode.Text = Dsc_Srch.fvpCode
                 JobDesc.Text = Dsc_Srch.fvpDesc

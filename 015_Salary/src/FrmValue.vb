@@ -270,7 +270,7 @@ Friend Class Frmvalue
         If KeyCode = 13 Then
             Call pcode_valid()
         ElseIf (KeyCode = 113) Then
-            Call frmDescSearch.outcall(CType(10, Short), "")
+            Call (New frmDescSearch).outcall(CType(10, Short), "")
             ' A result of zero means nothing was picked. The chosen code is only placed in Pcode,
             ' and Enter must still be pressed to load it.
             If Dsc_Srch.fvpCode = 0 Then Exit Sub

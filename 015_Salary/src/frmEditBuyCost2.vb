@@ -225,7 +225,7 @@ L1:
 	Private Sub fgList_KeyDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles fgList.KeyDown
 		If eventArgs.KeyCode = System.Windows.Forms.Keys.F2 Then
 			If fgList.Col = 1 Then
-				frmDescSearch.outcall(10, "")
+				Call (New frmDescSearch).outcall(10, "")
 				If Dsc_Srch.fvpCode <> 0 Then
 					fgList.set_TextMatrix(fgList.Row, 1, Dsc_Srch.fvpCode)
 					fgList.set_TextMatrix(fgList.Row, 2, Dsc_Srch.fvpDesc)

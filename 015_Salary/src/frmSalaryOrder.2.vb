@@ -30,7 +30,7 @@ Partial Friend Class frmSalaryOrder
             Case Keys.Return
                 Call DepCode_Valid()
             Case Keys.F2
-                Call frmDescSearch.outcall(13, "")
+                Call (New frmDescSearch).outcall(13, "")
                 ' A code of 0 means nothing was picked. Validation still runs on whatever the box
                 ' holds.
                 If Dsc_Srch.fvpCode <> 0 Then

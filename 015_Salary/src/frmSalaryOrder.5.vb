@@ -137,7 +137,7 @@ Partial Friend Class frmSalaryOrder
                 Call txtPost_valid()
             Case System.Windows.Forms.Keys.F2 '**** Search On Post Station********
                 ' A zero fvpCode means nothing was chosen, so the post box is left as it was.
-                Call frmDescSearch.outcall(14, "")
+                Call (New frmDescSearch).outcall(14, "")
                 If Dsc_Srch.fvpCode <> 0 Then
                     ' The search result is still run through txtPost_valid, so the description and
                     ' Tag come from p_base when it finds the code.
