@@ -68,7 +68,8 @@ CREATE TABLE P_Constant (
     IsAdvandeMakeDoc bit NULL, DayOfBuyWork float NULL, DocAutoFlag bit NULL, DocDateDay int NULL, GiftPayType smallint NULL,
     IsOverLaw bit NULL, KarAst int NULL, Lunch float NULL, defLunch float NULL, MarideBonAmnt float NULL, MinDayBonAmnt float NULL,
     ShiftType smallint NULL, SinglBonAmnt float NULL, SinglFood float NULL, SuportFood float NULL, TraficAmnt float NULL,
-    TrainBoxPrcnt float NULL, VacTime float NULL, NCTraficCode int NULL, NCLunchCode int NULL, NcDefLunchCode int NULL, NcDefWash int NULL, LastMonth int NULL
+    TrainBoxPrcnt float NULL, VacTime float NULL, NCTraficCode int NULL, NCLunchCode int NULL, NcDefLunchCode int NULL, NcDefWash int NULL, LastMonth int NULL,
+    ActiveDelay smallint NOT NULL DEFAULT 0
 )
 GO
 CREATE TABLE P_SalDesc (
