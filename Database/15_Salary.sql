@@ -139,7 +139,7 @@ CREATE TABLE P_CalcMonth (Yeeaar int NOT NULL, Moonth int NOT NULL)
 GO
 CREATE TABLE P_Fish (
     Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, OrderId int NULL, CostCode int NULL, DepId int NULL,
-    AstGroupCode int NULL, idJobCode int NULL, idBankCode int NULL, Account nvarchar(40) NULL, InsurBranch int NULL, TaxBranch int NULL,
+    AstGroupCode int NULL, idJobCode int NULL, Account nvarchar(40) NULL, InsurBranch int NULL, TaxBranch int NULL,
     FixSalary float NULL, WorkDays float NULL, WorkPay float NULL, OverPay float NULL, NightPay float NULL, FridayPay float NULL,
     AbsenceDed float NULL, NCIn float NULL, NCOut float NULL, GrossPay float NULL, InsIncome float NULL, EmpIns float NULL,
     BossIns float NULL, IdelIns float NULL, TaxIncome float NULL, Tax float NULL, Advance float NULL, NetPay float NULL,
@@ -182,7 +182,7 @@ CREATE VIEW P_PGift_v1 AS
 SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
 GO
 CREATE VIEW prs_grFish AS
-SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
+SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo, P.idBankCode FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
 GO
 -- Order print (frmSalaryOrder): final orders (QR9_003) and drafts (QR90_03) with the person, unit, job, post and order type.
 CREATE VIEW QR9_003 AS
@@ -307,9 +307,9 @@ BEGIN
     IF @Y IS NULL RETURN -1
     SET @H = CASE WHEN @M < 7 THEN 227.334 WHEN @M < 12 THEN 220 ELSE 212.67 END
     DELETE FROM P_Fish WHERE Yeeaar = @Y AND Moonth = @M
-    INSERT INTO P_Fish (Yeeaar, Moonth, Pcode, OrderId, CostCode, DepId, AstGroupCode, idJobCode, idBankCode, Account, InsurBranch, TaxBranch,
+    INSERT INTO P_Fish (Yeeaar, Moonth, Pcode, OrderId, CostCode, DepId, AstGroupCode, idJobCode, Account, InsurBranch, TaxBranch,
                         FixSalary, WorkDays, WorkPay, OverPay, NightPay, FridayPay, AbsenceDed, NCIn, NCOut, Advance)
-    SELECT @Y, @M, A.Pcode, O.OrderId, O.CostCode, O.DepId, O.AstGroupCode, O.idJobCode, P.idBankCode, P.Account, P.InsurBranch, P.TaxBranch,
+    SELECT @Y, @M, A.Pcode, O.OrderId, O.CostCode, O.DepId, O.AstGroupCode, O.idJobCode, P.Account, P.InsurBranch, P.TaxBranch,
            S.Fix, A.[Work] * 30 / @H, S.Fix * A.[Work] / @H,
            S.Fix / @H * ISNULL(A.[Over], 0) * ISNULL(C.CoeOver, 1.4),
            S.Fix / @H * ISNULL(A.night, 0) * ISNULL(C.CoeNight, 0.35),
