@@ -20,6 +20,11 @@ if ! listening; then
   for _ in $(seq 1 60); do listening && break; sleep 0.5; done
   listening || { echo "start.sh: SQL stand-in did not start, see run/sqlserver.log" >&2; exit 1; }
 fi
+# The TTAC statistics stand-in (003_ZenriRiaBiz's client calls it at TTACServiceAddress, default http://localhost:8733/).
+TTAC="$(ls "$REPO"/stubs/TTAC/bin/*/TTAC.dll 2>/dev/null | head -n1 || true)"
+if [ -n "$TTAC" ] && ! (exec 3<>"/dev/tcp/127.0.0.1/${TTAC_PORT:-8733}") 2>/dev/null; then
+  nohup dotnet "$TTAC" "${TTAC_PORT:-8733}" >"$REPO/run/ttac.log" 2>&1 &
+fi
 
 ODBC="$REPO/run/odbc"
 DRV=/usr/lib/x86_64-linux-gnu/odbc
