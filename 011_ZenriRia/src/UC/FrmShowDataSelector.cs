@@ -132,16 +132,6 @@ namespace ZenriRia.UC
             }
 
             txtID.Focus();
-            if (!MultiSelect)
-            {
-                gridEX1.RootTable.Columns[0].Visible = false;
-            }
-            else
-            {
-                gridEX1.RootTable.Columns[0].Visible = true;
-            }
-
-
             DataTable tmp = new DataTable();
 
             switch (TName)
@@ -236,9 +226,20 @@ select email from CompanyPersonIdent  group by email) aa where isnull(email,'')<
                     break;
                 #endregion
             }
+            tmp.Columns.Add("Select", typeof(bool)).SetOrdinal(0);
             dvprod = new DataView(tmp);
             dvprod.Sort = "ID";
             gridEX1.DataSource = dvprod;
+            if (!MultiSelect)
+            {
+                gridEX1.RootTable.Columns[0].Visible = false;
+            }
+            else
+            {
+                gridEX1.RootTable.Columns[0].Visible = true;
+            }
+
+
             dvindex = new DataTable();
             dvindex.Columns.Add("rowid", typeof(System.Int32));
             dvindex.Columns.Add("id");

@@ -366,19 +366,6 @@ namespace ZenriRia.UC
 
             txtID.Text = string.Empty;
             txtID.Focus();
-            // Column 0 holds the selection checkboxes, so it is only shown when several goods may
-            // be picked.
-            if (MultiSelect)
-            {
-                gridEX1.RootTable.Columns[0].Visible = true;
-            }
-            else
-            {
-                gridEX1.RootTable.Columns[0].Visible = false;
-            }
-
-
-             gridEX1.RootTable.Columns["Spec8"].Visible = true;
             // Stock counts movements in warehouse 10 only, while StockAll counts every inventory
             // whose class is not 100; both are limited to category 11 goods and to the current
             // fiscal year, taken as the first four characters of the dbo.SDate result. Each
@@ -431,6 +418,7 @@ group by h.GoodCode) p on p.GoodCode=t1.GoodCode
             dvprod = new System.Data.DataView(dt);
             dvprod.Sort = "ID";
             dvindex = new System.Data.DataTable();
+            dvindex.Columns.Add("Select", typeof(bool));
             dvindex.Columns.Add("rowid", typeof(int));
             dvindex.Columns.Add("ID");
             dvindex.Columns.Add("value");
@@ -470,6 +458,19 @@ group by h.GoodCode) p on p.GoodCode=t1.GoodCode
                     }
                 }
                 gridEX1.DataSource = dvindex;
+            // Column 0 holds the selection checkboxes, so it is only shown when several goods may
+            // be picked.
+            if (MultiSelect)
+            {
+                gridEX1.RootTable.Columns[0].Visible = true;
+            }
+            else
+            {
+                gridEX1.RootTable.Columns[0].Visible = false;
+            }
+
+
+             gridEX1.RootTable.Columns["Spec8"].Visible = true;
         }
 
         protected override void Dispose(bool disposing)

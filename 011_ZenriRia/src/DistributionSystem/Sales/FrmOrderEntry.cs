@@ -269,7 +269,6 @@ namespace ZenriRia.DistributionSystem.Sales
         /// </summary>
         private void FrmOrderEntry_Load(object sender, EventArgs e)
         {
-            gridProd.RootTable.Columns["Spec8"].Visible = true;
             // Only the type groups that have access rows for TypeNo 1805 and TypeMode 1 are
             // offered, excluding codes 4 and 9.
             DataTable dtype = Utility.DataAdapter(@"select t1.TGCode,t1.TGname from TypeGroups t1 inner join TypeGroupsAccess t2 on  T1.TGCode = T2.TGCode 
@@ -955,6 +954,7 @@ where (@CurDate BETWEEN h.StartDate AND h.EndDate)
             // The grid binds to a view, so the text filters act on the grid without reloading.
             dvprod = new DataView(dt);
             gridProd.DataSource = dvprod;
+            gridProd.RootTable.Columns["Spec8"].Visible = true;
             Cursor.Current = Cursors.Default;
         }
 

@@ -15,13 +15,13 @@ namespace ZenriRia.DistributionSystem.Sales
         public bool IsEdit = false;
         private void FrmShowOrderDetail_Load(object sender, EventArgs e)
         {
+            LoadData();
             // Outside edit mode the quantity column is read-only, so the update handler never
             // fires from user edits.
             if (!IsEdit)
             {
                 gridDistributDoc.RootTable.Columns["DistributQty"].EditType = Janus.Windows.GridEX.EditType.NoEdit;
             }
-            LoadData();
         }
 
         /// <summary>
