@@ -278,3 +278,79 @@ BEGIN
         SET @OK = 1
 END
 GO
+-- Invoice columns the distribution screens read (Fact and FactItem1 are made by 06_Sale.sql).
+IF COL_LENGTH('Fact', 'AddTotal') IS NULL ALTER TABLE Fact ADD AddTotal float NOT NULL DEFAULT 0, RedTotal float NOT NULL DEFAULT 0, GoodTotal float NULL, TempDocNo int NULL, TGCode int NULL, BaseTypeNo smallint NULL, BaseYear nvarchar(4) NULL, BaseNo int NULL
+GO
+IF COL_LENGTH('FactItem1', 'AddPercent') IS NULL ALTER TABLE FactItem1 ADD AddPercent float NOT NULL DEFAULT 0, RedPercent float NOT NULL DEFAULT 0
+GO
+-- Invoice lines with their header and the names of customer (DetailCode1) and visitor (DetailCode2).
+CREATE VIEW FactV
+AS
+SELECT f.TypeNo, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc AS DetailDesc1, f.DetailCode2, d2.DetailAccDesc AS DetailDesc2,
+    f.FactPrice, f.AddTotal, f.RedTotal, f.GoodTotal, f.TempDocNo, f.TGCode, f.BaseTypeNo, f.BaseYear, f.BaseNo, f.idGRDB, f.UserCode, f.PrintCount,
+    i.FactRowId, i.GoodCode, i.Amount, i.SecondAmount, i.Fee AS fee, i.Price, i.AddPercent, i.RedPercent, i.RowDesc
+FROM Fact f
+LEFT JOIN FactItem1 i ON i.TypeNo = f.TypeNo AND i.FinancYear = f.FinancYear AND i.FactNo = f.FactNo
+LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1
+LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
+GO
+-- Customers' particulars: ActArea is the customer's visitor (a detail account), email the customer group.
+CREATE TABLE CompanyPersonIdent (
+    CompanyCode int NOT NULL PRIMARY KEY,
+    ActArea int NULL,
+    email nvarchar(100) NULL,
+    Spec10 nvarchar(200) NULL, Spec11 nvarchar(200) NULL, Spec12 nvarchar(200) NULL, Spec13 nvarchar(200) NULL, Spec14 nvarchar(200) NULL,
+    Spec15 nvarchar(200) NULL, Spec16 nvarchar(200) NULL, Spec24 nvarchar(200) NULL, Spec26 nvarchar(200) NULL, Spec34 nvarchar(200) NULL,
+    Spec37 nvarchar(200) NULL, Spec39 nvarchar(200) NULL, Spec40 nvarchar(200) NULL, Spec41 nvarchar(200) NULL, Spec42 nvarchar(200) NULL,
+    Spec43 nvarchar(200) NULL, Spec44 nvarchar(200) NULL, Spec46 nvarchar(200) NULL
+)
+GO
+CREATE TABLE S_PromotionConditions (
+    ConditionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PromotionID int NOT NULL,
+    LevelID int NULL,
+    ConditionType int NULL,
+    Amount float NULL,
+    CalculateID int NULL,
+    RatioID int NULL,
+    ConStatus int NULL
+)
+GO
+CREATE TABLE S_PromotionConditionBasket (
+    ConditionID int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    PRIMARY KEY (ConditionID, GoodCode)
+)
+GO
+-- Prizes and discounts given to an order (OrderID), kept on its approval (OrderOkID) and its invoice (FactType/FinancYear/FactNo).
+CREATE TABLE S_SalesPromotion (
+    RegID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    OrderID int NULL,
+    OrderOkID int NULL,
+    GoodCode nvarchar(30) NULL,
+    ProAmount float NULL,
+    ProQty float NULL,
+    ProPayment float NULL,
+    BuyPrice float NULL,
+    PromotionID int NULL,
+    ConditionID int NULL,
+    LevelID int NULL,
+    PrizeType int NULL,
+    PrizeDetailID int NULL,
+    FactType smallint NULL,
+    FinancYear nvarchar(4) NULL,
+    FactNo int NULL
+)
+GO
+-- Each good's prices in the last price list (GoodPriceTypeH, 08_Buy.sql) in force on @Date.
+CREATE FUNCTION dbo.GetLastGPrice (@Date int)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT p.GoodCode, p.Pfprice, p.Psprice, p.Puprice
+    FROM GoodPriceType p
+    JOIN GoodPriceTypeH h ON h.PId = p.PId
+    WHERE h.FromDate = (SELECT MAX(h2.FromDate) FROM GoodPriceTypeH h2 JOIN GoodPriceType p2 ON p2.PId = h2.PId
+                        WHERE p2.GoodCode = p.GoodCode AND h2.FromDate <= @Date AND (h2.ToDate IS NULL OR h2.ToDate = 0 OR h2.ToDate >= @Date))
+)
+GO
