@@ -281,7 +281,7 @@ GO
 -- Invoice columns the distribution screens read (Fact and FactItem1 are made by 06_Sale.sql).
 IF COL_LENGTH('Fact', 'AddTotal') IS NULL ALTER TABLE Fact ADD AddTotal float NOT NULL DEFAULT 0, RedTotal float NOT NULL DEFAULT 0, GoodTotal float NULL, TempDocNo int NULL, TGCode int NULL, BaseTypeNo smallint NULL, BaseYear nvarchar(4) NULL, BaseNo int NULL
 GO
-IF COL_LENGTH('FactItem1', 'AddPercent') IS NULL ALTER TABLE FactItem1 ADD AddPercent float NOT NULL DEFAULT 0, RedPercent float NOT NULL DEFAULT 0
+IF COL_LENGTH('FactItem1', 'AddPercent') IS NULL ALTER TABLE FactItem1 ADD AddPercent float NOT NULL DEFAULT 0, RedPercent float NOT NULL DEFAULT 0, Bfee float NULL, RD_UID int NULL
 GO
 -- Invoice lines with their header and the names of customer (DetailCode1) and visitor (DetailCode2).
 CREATE VIEW FactV
