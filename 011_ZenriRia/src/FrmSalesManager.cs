@@ -465,8 +465,9 @@ and (f.StrDate between '" + jalnetixCalendar5.TextDate + "' and '" + jalnetixCal
             }
 
             var VRes = new JMLoader();
-            VRes.SqlConDB(ff, ref Server, ref DB, ref Uid, ref RepPath, ref RepServer, ref RepDB, ref RepUid,
-                ref RepPwd);
+            // Without Jet OLE DB (Mono) Config.mdb cannot be read here: the report folder then stays the default below.
+            try { VRes.SqlConDB(ff, ref Server, ref DB, ref Uid, ref RepPath, ref RepServer, ref RepDB, ref RepUid,
+                ref RepPwd); } catch (NotImplementedException) { }
             if (RepPath.Trim() == "")
                 RepPath = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(Assembly.GetEntryAssembly().Location),
                     @"Reports");
