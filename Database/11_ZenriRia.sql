@@ -294,15 +294,24 @@ LEFT JOIN FactItem1 i ON i.TypeNo = f.TypeNo AND i.FinancYear = f.FinancYear AND
 LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1
 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
 GO
--- Customers' particulars: ActArea is the customer's visitor (a detail account), email the customer group.
+-- Customers' particulars: ActArea is the customer's visitor (a detail account), EMail the customer group, Dsc3 the credit amount.
 CREATE TABLE CompanyPersonIdent (
     CompanyCode int NOT NULL PRIMARY KEY,
     ActArea int NULL,
-    email nvarchar(100) NULL,
-    Spec10 nvarchar(200) NULL, Spec11 nvarchar(200) NULL, Spec12 nvarchar(200) NULL, Spec13 nvarchar(200) NULL, Spec14 nvarchar(200) NULL,
-    Spec15 nvarchar(200) NULL, Spec16 nvarchar(200) NULL, Spec24 nvarchar(200) NULL, Spec26 nvarchar(200) NULL, Spec34 nvarchar(200) NULL,
-    Spec37 nvarchar(200) NULL, Spec39 nvarchar(200) NULL, Spec40 nvarchar(200) NULL, Spec41 nvarchar(200) NULL, Spec42 nvarchar(200) NULL,
-    Spec43 nvarchar(200) NULL, Spec44 nvarchar(200) NULL, Spec46 nvarchar(200) NULL
+    PersonImage image NULL,
+    EconomicCode nvarchar(200) NULL, Manager nvarchar(200) NULL, Address nvarchar(200) NULL, Tel nvarchar(200) NULL, Fax nvarchar(200) NULL, Dsc1 nvarchar(200) NULL,
+    Dsc2 nvarchar(200) NULL, Dsc3 float NULL, Dsc4 nvarchar(200) NULL, OtherSpec nvarchar(200) NULL, FactoryAdd nvarchar(200) NULL, creditDate nvarchar(200) NULL,
+    pType int NULL, idNo nvarchar(200) NULL, IssuePlace nvarchar(200) NULL, BDate nvarchar(200) NULL, BankName nvarchar(200) NULL, BPlace nvarchar(200) NULL,
+    FatherName nvarchar(200) NULL, LawyerCode nvarchar(200) NULL, StockMarketCode nvarchar(200) NULL, PIN nvarchar(200) NULL, Account nvarchar(200) NULL, Mobile nvarchar(200) NULL,
+    EMail nvarchar(200) NULL, FName nvarchar(200) NULL, AccountType int NULL, BranchCode nvarchar(200) NULL, ForiegnStatus int NULL, Login nvarchar(200) NULL,
+    PassWord nvarchar(200) NULL, CityCode int NULL, BirthDate nvarchar(200) NULL, Dsc7 nvarchar(200) NULL, Dsc8 nvarchar(200) NULL, Dsc9 nvarchar(200) NULL,
+    Dsc10 nvarchar(200) NULL, Spec10 nvarchar(200) NULL, Spec11 nvarchar(200) NULL, Spec12 nvarchar(200) NULL, Spec13 nvarchar(200) NULL, Spec14 nvarchar(200) NULL,
+    Spec15 nvarchar(200) NULL, Spec16 nvarchar(200) NULL, Spec17 nvarchar(200) NULL, Spec18 nvarchar(200) NULL, Spec19 nvarchar(200) NULL, Spec20 nvarchar(200) NULL,
+    Spec21 nvarchar(200) NULL, Spec22 nvarchar(200) NULL, Spec23 nvarchar(200) NULL, Spec24 nvarchar(200) NULL, Spec25 nvarchar(200) NULL, Spec26 nvarchar(200) NULL,
+    Spec27 nvarchar(200) NULL, Spec28 nvarchar(200) NULL, Spec29 nvarchar(200) NULL, Spec30 nvarchar(200) NULL, Spec31 nvarchar(200) NULL, Spec32 nvarchar(200) NULL,
+    Spec33 nvarchar(200) NULL, Spec34 nvarchar(200) NULL, Spec35 nvarchar(200) NULL, Spec36 nvarchar(200) NULL, Spec37 nvarchar(200) NULL, Spec38 nvarchar(200) NULL,
+    Spec39 nvarchar(200) NULL, Spec40 nvarchar(200) NULL, Spec41 nvarchar(200) NULL, Spec42 nvarchar(200) NULL, Spec43 nvarchar(200) NULL, Spec44 nvarchar(200) NULL,
+    Spec46 nvarchar(200) NULL, Spec48 nvarchar(200) NULL, Spec49 nvarchar(200) NULL
 )
 GO
 CREATE TABLE S_PromotionConditions (
@@ -353,4 +362,20 @@ RETURN (
     WHERE h.FromDate = (SELECT MAX(h2.FromDate) FROM GoodPriceTypeH h2 JOIN GoodPriceType p2 ON p2.PId = h2.PId
                         WHERE p2.GoodCode = p.GoodCode AND h2.FromDate <= @Date AND (h2.ToDate IS NULL OR h2.ToDate = 0 OR h2.ToDate >= @Date))
 )
+GO
+-- Order headers: the time an order was registered and the flag the approved-order list shows (Desc3 = '1').
+IF COL_LENGTH('GRDBHeader', 'time') IS NULL ALTER TABLE GRDBHeader ADD [time] nvarchar(8) NULL, Desc3 nvarchar(50) NULL
+GO
+-- Credit check of an order (idGRDB) on @Date: '' while the customer's credit (CompanyPersonIdent.Dsc3; none or 0 = no limit) covers
+-- his invoices to that date (returns deducted) plus this order; otherwise the reason, which the approved-order list shows.
+CREATE FUNCTION dbo.S_Fn_CheckCredit (@idGRDB int, @UserCode int, @Date int)
+RETURNS nvarchar(200)
+AS
+BEGIN
+    RETURN (SELECT CASE WHEN ISNULL(c.Dsc3, 0) <= 0 THEN ''
+        WHEN ISNULL((SELECT SUM(CASE f.TypeNo WHEN 13 THEN -f.FactPrice ELSE f.FactPrice END) FROM Fact f WHERE f.DetailCode1 = h.DetailCode1 AND f.TypeNo IN (12, 13) AND f.FactDate <= @Date), 0)
+           + ISNULL((SELECT SUM(b.Amount * b.Fee) FROM GoodRDBase b WHERE b.TypeNo = h.TypeNo AND b.FinancYear = h.FinancYear AND b.RDBaseNo = h.RDBaseNo), 0) > c.Dsc3
+        THEN N'مانده مشتری با این سفارش از اعتبار او بیشتر است' ELSE '' END
+        FROM GRDBHeader h LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = h.DetailCode1 WHERE h.idGRDB = @idGRDB)
+END
 GO
