@@ -379,3 +379,12 @@ BEGIN
         FROM GRDBHeader h LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = h.DetailCode1 WHERE h.idGRDB = @idGRDB)
 END
 GO
+-- The tax-system id an invoice was registered under (shown in the sales manager's invoice list).
+CREATE TABLE S_FactTax (
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    FactNo int NOT NULL,
+    TaxId nvarchar(50) NULL,
+    PRIMARY KEY (TypeNo, FinancYear, FactNo)
+)
+GO
