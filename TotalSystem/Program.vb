@@ -9,6 +9,8 @@ Module Program
     Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        ' An error a screen does not handle is shown and the program goes on, as WinForms' own dialog does.
+        AddHandler Application.ThreadException, Sub(S, E) MsgBox(E.Exception.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight, "خطا")
         ' The start runs as the inventory accounting system (InvAcc, mdlInvAcc.ThisSystem).
         Pub1.SystemID = 3
         Dim Login As New frmLogin

@@ -127,6 +127,8 @@ namespace Telerik.WinControls.UI
 
     public class RadMenu : MenuStrip, RadControl
     {
+        // Mono draws a right-to-left menu strip's first items past its left edge; the items stay left to right here.
+        public override RightToLeft RightToLeft { get => RightToLeft.No; set { } }
         public void BeginInit() { }
         public void EndInit() { }
         public string ThemeName { get; set; }
