@@ -64,8 +64,9 @@ CREATE TABLE RecPayType (
     RPID int NOT NULL PRIMARY KEY,
     RPCode smallint NOT NULL,
     RPDsc nvarchar(100) NOT NULL,
-    AstAccCode int NULL,
-    RPGroup int NULL,
+    AstCode int NULL,
+    grpCode int NULL,
+    MaliatFlag bit NOT NULL DEFAULT 0,
     MaliatPercent decimal(9,2) NULL,
     MaliatAstCode int NULL,
     BaseType smallint NULL,
@@ -175,15 +176,15 @@ CREATE TABLE ChequeSerials (
 GO
 CREATE VIEW R_vwRPTypeDsc
 AS
-SELECT T.RPID, T.RPCode, T.RPDsc, T.AstAccCode, T.AstAccCode AS AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.RPGroup, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
-FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode LEFT JOIN R_RpGroup G ON G.GrpCode = T.RPGroup
+SELECT T.RPID, T.RPCode, T.RPDsc, T.AstCode AS AstAccCode, T.AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.grpCode AS RPGroup, T.grpCode, T.MaliatFlag, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
+FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstCode LEFT JOIN R_RpGroup G ON G.GrpCode = T.grpCode
 GO
 -- Rows of a voucher as frmRecPay_new's grid loads them (by column name).
 CREATE VIEW R_vwRecPayItemV
 AS
 SELECT I.idRow, I.idRP, I.FinancYear, I.DevID, I.ReceiveNo, I.RPCode, I.BaseYear, I.BaseNo, T.RPDsc, I.DetailCode1, I.RowPrice, I.RowTax, I.Creditdays, I.RowDesc, I.RPID,
-    ISNULL(A.AccCondition, 1) AS AccCondition, I.BaseTypeNo, I.BaseType, T.AstAccCode AS AstCode, T.MaliatAstCode, I.BranchItem
-FROM RecPayItem I LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode
+    ISNULL(A.AccCondition, 1) AS AccCondition, I.BaseTypeNo, I.BaseType, T.AstCode, T.MaliatAstCode, I.BranchItem
+FROM RecPayItem I LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstCode
 GO
 CREATE VIEW RecPayV
 AS
@@ -238,9 +239,9 @@ SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, @AstCode, NULLIF(@De
     CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @AstCode
 INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
-SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, T.AstAccCode, NULLIF(I.DetailCode1, 0), ISNULL(I.RowDesc, @Desc),
+SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, T.AstCode, NULLIF(I.DetailCode1, 0), ISNULL(I.RowDesc, @Desc),
     CASE WHEN @RPCode = 1 THEN 0 ELSE I.RowPrice END, CASE WHEN @RPCode = 1 THEN I.RowPrice ELSE 0 END
-FROM RecPayItem I INNER JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstAccCode
+FROM RecPayItem I INNER JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstCode
 WHERE I.idRP = @idRP
 UPDATE RecPay SET TempDocNo = @tempDocNo, idAutoDoc = @idAutoDoc WHERE idRP = @idRP
 GO
@@ -293,4 +294,9 @@ INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VA
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 3, N'برگشتي', 0, 401)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 2, N'پاس شده', 0, 402)
+GO
+-- Bank accounts for the bank reconciliation screens: the detail accounts of the bank class (26, as frmCheqDefMain lists banks).
+CREATE VIEW R_vwBanksDetCode
+AS
+SELECT DetailAccCode, DetailAccDesc FROM A_DetailAccIdent WHERE DetailClass = 26
 GO
