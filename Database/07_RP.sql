@@ -69,7 +69,7 @@ CREATE TABLE RecPayType (
     MaliatFlag bit NOT NULL DEFAULT 0,
     MaliatPercent decimal(9,2) NULL,
     MaliatAstCode int NULL,
-    BaseType smallint NULL,
+    BaseType smallint NOT NULL DEFAULT 0,
     BaseTypeNo smallint NULL,
     BaseDetailNo smallint NOT NULL DEFAULT 0,
     DetailNo int NULL
@@ -176,7 +176,7 @@ CREATE TABLE ChequeSerials (
 GO
 CREATE VIEW R_vwRPTypeDsc
 AS
-SELECT T.RPID, T.RPCode, T.RPDsc, T.AstCode AS AstAccCode, T.AstCode, A.AstAccDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.grpCode AS RPGroup, T.grpCode, T.MaliatFlag, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
+SELECT T.RPID, T.RPCode, T.RPDsc, T.AstCode AS AstAccCode, T.AstCode, A.AstAccDesc, A.AstAccDesc AS AstDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.grpCode AS RPGroup, T.grpCode, T.MaliatFlag, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
 FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstCode LEFT JOIN R_RpGroup G ON G.GrpCode = T.grpCode
 GO
 -- Rows of a voucher as frmRecPay_new's grid loads them (by column name).
