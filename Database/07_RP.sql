@@ -284,10 +284,10 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 402, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 403)
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 404)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 2, 401, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 2, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 2, 403)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 2, 404)
 GO
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 2, N'وصول شده', 0, 401)
