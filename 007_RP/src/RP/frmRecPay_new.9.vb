@@ -278,6 +278,7 @@ Partial Friend Class frmRecPay_new
                                     " INNER JOIN dbo.A_DetailGroupType ON dbo.A_DetailGroupType.ClassType = dbo.A_DetailClass.ClassType" & _
                                     " WHERE  A_DetailGroupType.ClassType = " & JMPUB.Tools.NullCheck(rsCurDevice.Rows(0).Item("Detail2Type").ToString, "1") & " Order by  A_DetailClass.ClassType", _
                                     Nothing, "", True, 0, 200, False, False, 3600)
+        Branch.DataSource = JMPUB.SQLLib.SelectX("SELECT InvName, DetailCode FROM dbo.Inventory WHERE DetailCode IS NOT NULL", Nothing, "", True, 0, 200, False, False, 3600)
         ' ---------------------------------------------------------------
         Reload = True
         outcall = True
