@@ -323,3 +323,8 @@ FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear A
 WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType = -1 OR V.AlDocNo > 0)
 ORDER BY V.DocDate, V.TempDocNo
 GO
+-- Currency name and rate of a detail account kept in a currency (A_DetailAccIdent.ACode), for the voucher grids.
+CREATE VIEW A_DAI_ArzName
+AS
+SELECT D.DetailAccCode, D.ACode, Z.AName, Z.APrice FROM A_DetailAccIdent D INNER JOIN A_Arz Z ON Z.ACode = D.ACode
+GO
