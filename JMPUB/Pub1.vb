@@ -243,7 +243,7 @@ Public Module Pub1
         EDITFS = 3
         MODIFY = 3
         mEdit = 3
-        frmStateEditable = 3
+        frmStateEditable = 2
         frmStateModify = 3
         Duplicate = 4
         Find = 5

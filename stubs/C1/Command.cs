@@ -50,6 +50,7 @@ namespace C1.Win.C1Command
 
     public class C1CommandDock : Panel, ISupportInitialize
     {
+        public C1CommandDock() { Dock = DockStyle.Top; }
         public void BeginInit() => SuspendLayout();
         public void EndInit() => ResumeLayout();
         public int Id { get; set; }
