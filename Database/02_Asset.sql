@@ -1,7 +1,7 @@
 -- 002_Asset: the fixed-asset register, its lookup lists, depreciation, disposals, repairs and their accounting documents.
 CREATE TABLE As_zcMain (
     bh nvarchar(50) NOT NULL PRIMARY KEY,
-    mc nvarchar(200) NULL, xh nvarchar(100) NULL, zclb nvarchar(100) NULL, category nvarchar(100) NULL, gbbh nvarchar(30) NULL, xxpz nvarchar(200) NULL,
+    mc nvarchar(200) NULL, xh nvarchar(100) NULL, zclb nvarchar(100) NULL, gbbh nvarchar(30) NULL, xxpz nvarchar(200) NULL,
     sccj nvarchar(30) NULL, sccjDesc nvarchar(200) NULL, ccrq int NULL, zjfs nvarchar(100) NULL, sybm nvarchar(100) NULL, syqk nvarchar(100) NULL,
     cfdd nvarchar(100) NULL, bgry nvarchar(100) NULL, rzrq int NULL, sl float NOT NULL DEFAULT 0, dw nvarchar(30) NULL, dj float NOT NULL DEFAULT 0,
     zcyz float NOT NULL DEFAULT 0, ljzj float NOT NULL DEFAULT 0, zcjz float NOT NULL DEFAULT 0, jczl float NULL, zjff nvarchar(100) NULL, nx int NULL,
@@ -126,7 +126,7 @@ BEGIN
     IF @Mode >= 1 AND @DocType IN (8, 9)
     BEGIN
         IF NOT EXISTS (SELECT * FROM As_zcMain WHERE bh = @bh)
-            INSERT INTO As_zcMain SELECT bh, mc, xh, zclb, category, gbbh, xxpz, sccj, sccjDesc, ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx,
+            INSERT INTO As_zcMain SELECT bh, mc, xh, zclb, gbbh, xxpz, sccj, sccjDesc, ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx,
                 djrq, djr, DetailCode, DetailCodeDesc, tempdocno, docyear, rdno, rdtype, invname, tempdocnouse, docyearuse, rdnouse, yearrdnouse, idAutoDocBuy, idAutoDocUse, Tax, memo, NULL
             FROM As_AssetSaleLog WHERE bh = @bh
         SELECT @Cost = zcyz, @Acc = ljzj, @Amount = ISNULL(valdispose, 0), @zclb = zclb, @DetailCode = ISNULL(@DetailCode, DetailCode) FROM As_AssetSaleLog WHERE bh = @bh
