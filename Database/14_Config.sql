@@ -176,10 +176,10 @@ IF COL_LENGTH('GoodCredit', 'gcount') IS NULL ALTER TABLE GoodCredit ADD gcount 
 GO
 IF COL_LENGTH('BGoodCredit', 'gcount') IS NULL ALTER TABLE BGoodCredit ADD gcount float NULL
 GO
--- frmConfig shows every system constant: the company row starts with zeros and empty texts where it has none.
+-- frmConfig shows every system constant: the company row starts with zeros and empty texts where it has none (the display times and tablet key are saved as numbers).
 UPDATE Z_Config SET TaxAst = ISNULL(TaxAst, 0), MaxSaleAward = ISNULL(MaxSaleAward, 0), MaxCreditCheq = ISNULL(MaxCreditCheq, 0), ShareDays = ISNULL(ShareDays, 0),
     SharePer = ISNULL(SharePer, 0), BuyShareDays = ISNULL(BuyShareDays, 0), BuySharePer = ISNULL(BuySharePer, 0), BarghashtDays = ISNULL(BarghashtDays, 0),
     BarghashtPer = ISNULL(BarghashtPer, 0), ChkStockDarkhast = ISNULL(ChkStockDarkhast, 0), Runningtimer = ISNULL(Runningtimer, ''), LastStatusFilterPay = ISNULL(LastStatusFilterPay, ''),
-    LastStatusFilterRec = ISNULL(LastStatusFilterRec, ''), StartTime = ISNULL(StartTime, ''), EndTime = ISNULL(EndTime, ''), Lictablet = ISNULL(Lictablet, ''),
+    LastStatusFilterRec = ISNULL(LastStatusFilterRec, ''), StartTime = ISNULL(NULLIF(StartTime, ''), '0'), EndTime = ISNULL(NULLIF(EndTime, ''), '0'), Lictablet = ISNULL(NULLIF(Lictablet, ''), '0'),
     Chklictablet = ISNULL(Chklictablet, 0), MaxReqActDays = ISNULL(MaxReqActDays, 0), MyDocChap = ISNULL(MyDocChap, '')
 GO
