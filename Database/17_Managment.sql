@@ -149,3 +149,10 @@ SELECT depth, nodeKey, parentNodeKey, settingDesc, key1, BaseMode, Type FROM (
 ) s
 ORDER BY depth, Ord, nodeKey
 GO
+-- For 014_Config (15_Salary.sql runs after 14): frmP_Constant1 shows every payroll constant of the row 15_Salary.sql makes; FishReport is the payslip report it names.
+IF COL_LENGTH('P_Constant', 'FishReport') IS NULL ALTER TABLE P_Constant ADD FishReport nvarchar(100) NULL
+GO
+UPDATE P_Constant SET SinglFood = ISNULL(SinglFood, 0), SuportFood = ISNULL(SuportFood, 0), MarideBonAmnt = ISNULL(MarideBonAmnt, 0), SinglBonAmnt = ISNULL(SinglBonAmnt, 0),
+    TrainBoxPrcnt = ISNULL(TrainBoxPrcnt, 0), VacTime = ISNULL(VacTime, 0), AstAdvance = ISNULL(AstAdvance, 0), KarAst = ISNULL(KarAst, 0), CoeIncVac = ISNULL(CoeIncVac, 0),
+    MinDayBonAmnt = ISNULL(MinDayBonAmnt, 0), FishReport = ISNULL(FishReport, '')
+GO
