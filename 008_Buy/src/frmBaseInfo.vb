@@ -148,13 +148,14 @@ Friend Class frmBaseInfo
             If x < 0 Then
                 Exit Sub
             End If
+            ParrentForm.dtcBaseSource.DataSource = SQLLib.UseX("G_Base", " BaseType = " & CurBaseKind)
         Else
             sql = "INSERT INTO G_Base(BaseType,BaseCode,BaseDesc) Values( "
             sql = sql & CurBaseKind & ", " & Trim(BaseCode.Text) & ", '" & Replace(Trim(BaseDesc.Text), "'", "''") & "')"
             x = SQLLib.ExecuteX(sql, True, 200, False, True, 0, Nothing)
             If x < 0 Then Exit Sub
-            ' Refresh the list and the count label, then move to the new row.
-            ParrentForm.dtcBaseSource.ResetBindings(False)
+            ' Refresh the list (read again) and the count label, then move to the new row.
+            ParrentForm.dtcBaseSource.DataSource = SQLLib.UseX("G_Base", " BaseType = " & CurBaseKind)
             ParrentForm.RecCount.Text = CStr(ParrentForm.dtcBaseSource.Count)
             ParrentForm.dtcBaseSource.Position = ParrentForm.dtcBaseSource.find("BaseCode", CDbl(VB6.Format(BaseCode.Text)))
         End If

@@ -120,7 +120,7 @@ Friend Class frmBases
         If lError < 0 Then
             GoTo DeleteError
         Else
-            Me.dtcBaseSource.ResetBindings(False)
+            Me.dtcBaseSource.DataSource = SQLLib.UseX("G_Base", " BaseType = " & FormBaseKind)
             Me.RecCount.Text = Str(Val(Me.RecCount.Text) - 1)
             ' Moves to the next row, and goes back to the first row if that next row is the last
             ' one.
