@@ -37,9 +37,9 @@ Friend Class frmBaseInfo
 
         FormName_.dtcBaseSource.Position = FormName_.dtcBaseSource.find("BaseCode", CDbl(BaseCode.Text))
 
-        ' Position 0 is taken as no matching row, so the entry is new (state 2); otherwise the
+        ' A code not found is new (state 2; Position never goes below 0 while rows exist); otherwise the
         ' row's description is loaded and the code locked for editing (state 3).
-        If FormName_.dtcBaseSource.Position = -1 Then
+        If FormName_.dtcBaseSource.find("BaseCode", CDbl(BaseCode.Text)) = -1 Then
             state = 2
         Else
 
