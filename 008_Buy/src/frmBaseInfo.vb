@@ -37,9 +37,9 @@ Friend Class frmBaseInfo
 
         FormName_.dtcBaseSource.Position = FormName_.dtcBaseSource.find("BaseCode", CDbl(BaseCode.Text))
 
-        ' Position 0 is taken as no matching row, so the entry is new (state 2); otherwise the
+        ' A code not found is new (state 2; Position never goes below 0 while rows exist); otherwise the
         ' row's description is loaded and the code locked for editing (state 3).
-        If FormName_.dtcBaseSource.Position = -1 Then
+        If FormName_.dtcBaseSource.find("BaseCode", CDbl(BaseCode.Text)) = -1 Then
             state = 2
         Else
 
@@ -148,13 +148,14 @@ Friend Class frmBaseInfo
             If x < 0 Then
                 Exit Sub
             End If
+            ParrentForm.dtcBaseSource.DataSource = SQLLib.UseX("G_Base", " BaseType = " & CurBaseKind)
         Else
             sql = "INSERT INTO G_Base(BaseType,BaseCode,BaseDesc) Values( "
             sql = sql & CurBaseKind & ", " & Trim(BaseCode.Text) & ", '" & Replace(Trim(BaseDesc.Text), "'", "''") & "')"
             x = SQLLib.ExecuteX(sql, True, 200, False, True, 0, Nothing)
             If x < 0 Then Exit Sub
-            ' Refresh the list and the count label, then move to the new row.
-            ParrentForm.dtcBaseSource.ResetBindings(False)
+            ' Refresh the list (read again) and the count label, then move to the new row.
+            ParrentForm.dtcBaseSource.DataSource = SQLLib.UseX("G_Base", " BaseType = " & CurBaseKind)
             ParrentForm.RecCount.Text = CStr(ParrentForm.dtcBaseSource.Count)
             ParrentForm.dtcBaseSource.Position = ParrentForm.dtcBaseSource.find("BaseCode", CDbl(VB6.Format(BaseCode.Text)))
         End If
