@@ -224,6 +224,8 @@ class Translator
             bool named = ps.Any(p => p.s.Equals("AS", StringComparison.OrdinalIgnoreCase) || p.s.StartsWith("AS \"")) || (ps.Count >= 2 && ps[^1].k == 0 && ps[^2].k == 0);
             bool col = ps.Count == 1 && (ps[0].s.EndsWith("*") || ps[0].k == 0) && (char.IsLetter(ps[0].s[0]) || ps[0].s[0] is '"' or '_' || ps[0].s.EndsWith("*")) && !ps[0].s.Contains('(');
             if (top && !listDone && !named && !col && ps.Count > 0) { pieces.Add(("AS \"\"", 3)); }
+            // t.col keeps its name, so that ORDER BY col means this column, as SQL Server reads it.
+            else if (top && !listDone && !named && col && !ps[0].s.EndsWith("*") && ps[0].s.LastIndexOf('.') is int dot && dot > 0) { var last = ps[0].s[(dot + 1)..]; pieces.Add(("AS " + (last.StartsWith("\"") ? last : "\"" + last + "\""), 3)); }
             item++; itemOps = 0; itemCast = itemWeak = null; itemStartPiece = pieces.Count;
         }
         for (int i = 0; i < ns.Count; i++)
