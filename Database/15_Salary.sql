@@ -66,7 +66,7 @@ CREATE TABLE P_Constant (
     OfficeAdd nvarchar(250) NULL, Motto nvarchar(250) NULL, MaxDayInMonth12 int NULL, NTaxYearGift float NULL, MaxYearGift float NULL,
     AdvancePercent float NULL, AstAdvance int NULL, AstCredAdvance int NULL, DetailCredAdvance int NULL, IsAdvanceAfterLoan bit NULL,
     IsAdvandeMakeDoc bit NULL, DayOfBuyWork float NULL, DocAutoFlag bit NULL, DocDateDay int NULL, GiftPayType smallint NULL,
-    IsOverLaw bit NULL, KarAst int NULL, Lunch float NULL, defLunch float NULL, MarideBonAmnt float NULL, MinDayBonAmnt float NULL,
+    IsOverLaw smallint NULL, KarAst int NULL, Lunch float NULL, defLunch float NULL, MarideBonAmnt float NULL, MinDayBonAmnt float NULL,
     ShiftType smallint NULL, SinglBonAmnt float NULL, SinglFood float NULL, SuportFood float NULL, TraficAmnt float NULL,
     TrainBoxPrcnt float NULL, VacTime float NULL, NCTraficCode int NULL, NCLunchCode int NULL, NcDefLunchCode int NULL, NcDefWash int NULL, LastMonth int NULL,
     ActiveDelay smallint NOT NULL DEFAULT 0
