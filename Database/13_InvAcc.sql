@@ -6,3 +6,55 @@ CREATE TABLE BaseDoc (
     DocFlag bit NOT NULL DEFAULT 0
 )
 GO
+-- Kinds of detail accounts (A_DetailClass.ClassType) with their default detail group (frmDetailClass, frmDetailAcc, Dsc_Srch).
+CREATE TABLE A_DetailGroupType (
+    ClassType smallint NOT NULL PRIMARY KEY,
+    ClassTypeDesc nvarchar(100) NOT NULL,
+    GIDDef int NULL
+)
+GO
+-- Contact persons of a company (frmCompanyPersonels).
+CREATE TABLE CompanyPersonels (
+    PersonID int NOT NULL PRIMARY KEY,
+    CompanyCode int NULL,
+    LName nvarchar(100) NULL,
+    Position nvarchar(100) NULL,
+    Date nvarchar(10) NULL,
+    Credit bit NOT NULL DEFAULT 0
+)
+GO
+-- Captions of the category feature columns 1..15 (frmCategory, frmSearchCatSpecKalaha).
+CREATE TABLE GoodCatFeature (
+    SpecDesc1 nvarchar(50) NULL, SpecDesc2 nvarchar(50) NULL, SpecDesc3 nvarchar(50) NULL, SpecDesc4 nvarchar(50) NULL, SpecDesc5 nvarchar(50) NULL,
+    SpecDesc6 nvarchar(50) NULL, SpecDesc7 nvarchar(50) NULL, SpecDesc8 nvarchar(50) NULL, SpecDesc9 nvarchar(50) NULL, SpecDesc10 nvarchar(50) NULL,
+    SpecDesc11 nvarchar(50) NULL, SpecDesc12 nvarchar(50) NULL, SpecDesc13 nvarchar(50) NULL, SpecDesc14 nvarchar(50) NULL, SpecDesc15 nvarchar(50) NULL
+)
+GO
+-- One row per pricing run of a category (frmCalculatePricing, frmCalcDelete).
+CREATE TABLE INA_CalculateHistory (
+    IdCalculate int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CalculateDate int NULL,
+    CalculateNumber int NOT NULL,
+    strCalculateDate nvarchar(10) NULL,
+    CalculateTime nvarchar(10) NULL,
+    HostName nvarchar(100) NULL,
+    UserCode int NULL,
+    SysCode smallint NULL,
+    CatCode int NULL,
+    FinancYear smallint NULL,
+    CalcDesc nvarchar(200) NULL
+)
+GO
+-- Inventories offered in the inventory pickers (frmDeltag, frmInvVerify_*, frmTadilDocClosing).
+CREATE VIEW InventoryI
+AS
+SELECT * FROM Inventory
+GO
+IF COL_LENGTH('GoodGroup', 'PGId') IS NULL ALTER TABLE GoodGroup ADD PGId int NULL
+GO
+IF COL_LENGTH('Good', 'DetailFlag') IS NULL ALTER TABLE Good ADD DetailFlag bit NULL
+GO
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (1, N'انبارها')
+GO
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (3, N'كاركنان')
+GO

@@ -161,9 +161,9 @@ Partial Class frmAmountUpdate
         'flxDetail
         '
         Me.flxDetail.BorderStyle = C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum.XpThemes
-        Me.flxDetail.Cols = 6
-        Me.flxDetail.ColumnInfo = "6,0,0,0,0,90,Columns:0{Name:""RowId"";Caption:""رديف"";}" & vbTab & "1{Caption:""كد كالا"";}" & vbTab & "2{Ca" &
-            "ption:""نام كالا"";}" & vbTab & "3{Caption:""تعداد/مقدار اصلاحى"";}" & vbTab & "4{Caption:""Id_UID"";}" & vbTab & "5{Caption:""Desc"";}" & vbTab
+        Me.flxDetail.Cols = 7
+        Me.flxDetail.ColumnInfo = "7,0,0,0,0,90,Columns:0{Name:""RowId"";Caption:""رديف"";}" & vbTab & "1{Caption:""كد كالا"";}" & vbTab & "2{Ca" &
+            "ption:""نام كالا"";}" & vbTab & "3{Caption:""تعداد/مقدار"";}" & vbTab & "4{Caption:""تعداد/مقدار اصلاحى"";}" & vbTab & "5{Caption:""Id_UID"";}" & vbTab & "6{Caption:""Desc"";}" & vbTab
         Me.flxDetail.Editable = C1.Win.C1FlexGrid.Classic.EditableSettings.flexEDKbdMouse
         Me.flxDetail.ExplorerBar = C1.Win.C1FlexGrid.Classic.ExplorerBarSettings.flexExSortShow
         Me.flxDetail.ExtendLastCol = True

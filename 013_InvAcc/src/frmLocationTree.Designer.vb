@@ -187,6 +187,7 @@ Partial Class frmLocationTree
         '
         Me.ImageCollection1.ImageSize = New System.Drawing.Size(32, 32)
         Me.ImageCollection1.ImageStream = CType(resources.GetObject("ImageCollection1.ImageStream"), DevExpress.Utils.ImageCollectionStreamer)
+        For ImgNo As Integer = 1 To 4 - Me.ImageCollection1.Images.Count : Me.ImageCollection1.Images.Add(New System.Drawing.Bitmap(32, 32)) : Next
         Me.ImageCollection1.Images.SetKeyName(0, "hand point.ico")
         Me.ImageCollection1.Images.SetKeyName(1, "home.ico")
         Me.ImageCollection1.Images.SetKeyName(2, "grid select column-2.ico")
