@@ -240,7 +240,12 @@ IF OBJECT_ID('A_DetailClass') IS NULL
 CREATE TABLE A_DetailClass (ClassCode int NOT NULL PRIMARY KEY, ClassDesc nvarchar(200) NOT NULL, ClassType smallint NULL)
 GO
 IF OBJECT_ID('GoodCategory') IS NULL
-CREATE TABLE GoodCategory (CatCode int NOT NULL PRIMARY KEY, CatName nvarchar(200) NOT NULL, CatType smallint NULL)
+CREATE TABLE GoodCategory (CatCode int NOT NULL PRIMARY KEY, CatName nvarchar(200) NOT NULL, CatType smallint NULL,
+    AstCode int NULL, DivAstCode int NULL, DetailFlag bit NOT NULL DEFAULT 0, DetailName nvarchar(50) NULL, OtherN1C nvarchar(50) NULL, OtherN2C nvarchar(50) NULL,
+    CatclassCode smallint NULL, Ordering smallint NOT NULL DEFAULT 3,
+    SpecDesc1 bit NOT NULL DEFAULT 0, SpecDesc2 bit NOT NULL DEFAULT 0, SpecDesc3 bit NOT NULL DEFAULT 0, SpecDesc4 bit NOT NULL DEFAULT 0, SpecDesc5 bit NOT NULL DEFAULT 0,
+    SpecDesc6 bit NOT NULL DEFAULT 0, SpecDesc7 bit NOT NULL DEFAULT 0, SpecDesc8 bit NOT NULL DEFAULT 0, SpecDesc9 bit NOT NULL DEFAULT 0, SpecDesc10 bit NOT NULL DEFAULT 0,
+    SpecDesc11 bit NOT NULL DEFAULT 0, SpecDesc12 bit NOT NULL DEFAULT 0, SpecDesc13 bit NOT NULL DEFAULT 0, SpecDesc14 bit NOT NULL DEFAULT 0, SpecDesc15 bit NOT NULL DEFAULT 0)
 GO
 -- Activity/cost-center detail accounts for search code 11 (the search reads its query into a varchar(100)).
 CREATE VIEW A_vwDetailCostCenter
