@@ -79,7 +79,7 @@ Friend Class frmCategory
                     InTrans = True
                     Dim qstr As String = Make_Del_Str(i)
                     Debug.Print(qstr)
-                    If SQLLib.ExecuteX(qstr, False, 200, False, True, 1, Nothing) < 0 Then GoTo L1
+                    If SQLLib.ExecuteX(qstr, False, 200, False, True, 1, Tr) < 0 Then GoTo L1
                     NoDeleted += 1
                 End If
                 VSCATEGORY.set_TextMatrix(i, colSelect, 0)
@@ -227,7 +227,7 @@ L1:
                     Debug.Print(qstr)
                     System.Windows.Forms.Application.DoEvents()
 
-                    If SQLLib.ExecuteX(qstr, False, 200, False, True, 1, Nothing) < 0 Then GoTo L2
+                    If SQLLib.ExecuteX(qstr, False, 200, False, True, 1, Tr) < 0 Then GoTo L2
                     ' Clearing the new flag makes the next save of this row an update.
                     VSCATEGORY.set_TextMatrix(I, colNewFlag, 0)
                 Else
@@ -235,7 +235,7 @@ L1:
 
                     System.Windows.Forms.Application.DoEvents()
 
-                    If SQLLib.ExecuteX(SQLX, False, 200, False, True, 1, Nothing) < 0 Then GoTo L2
+                    If SQLLib.ExecuteX(SQLX, False, 200, False, True, 1, Tr) < 0 Then GoTo L2
                 End If
 
                 System.Windows.Forms.Application.DoEvents()
