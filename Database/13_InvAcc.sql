@@ -82,3 +82,18 @@ CREATE TABLE GoodImport (
     C6 nvarchar(100) NULL, C7 nvarchar(100) NULL, C8 nvarchar(100) NULL, C9 nvarchar(100) NULL, C10 nvarchar(100) NULL
 )
 GO
+-- Detail accounts listed per class (frmDetailAccIdent).
+CREATE VIEW A_detailAccIdentsV
+AS
+SELECT * FROM A_DetailAccIdent
+GO
+-- A description in one spelling: Arabic yeh and kaf as the Persian letters, no outer spaces (duplicate checks of frmDetailAcc, 006 frmCompanyLimit).
+CREATE FUNCTION dbo.MapStr (@Value nvarchar(200))
+RETURNS nvarchar(200)
+AS
+BEGIN
+    RETURN LTRIM(RTRIM(REPLACE(REPLACE(@Value, NCHAR(1610), NCHAR(1740)), NCHAR(1603), NCHAR(1705))))
+END
+GO
+IF COL_LENGTH('A_DetailAccIdent', 'Map_DetailAccDesc') IS NULL ALTER TABLE A_DetailAccIdent ADD Map_DetailAccDesc AS LTRIM(RTRIM(REPLACE(REPLACE(DetailAccDesc, NCHAR(1610), NCHAR(1740)), NCHAR(1603), NCHAR(1705))))
+GO
