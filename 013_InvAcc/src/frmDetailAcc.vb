@@ -367,7 +367,7 @@ Public Class frmDetailAcc
 				Str1 = Str1 & ",Null"
 			End If
             ' When no currency text is shown, ACode is written as 0.
-            Str1 = Str1 & " , " + IIf(dcbArz.Text = "", "0", dcbArz.SelectedValue.ToString()) & ")"
+            Str1 = Str1 & " , " + If(dcbArz.Text = "", "0", dcbArz.SelectedValue.ToString()) & ")"
 
         Else
             Str1 = "update A_DetailAccident set "
