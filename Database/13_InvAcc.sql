@@ -97,3 +97,18 @@ END
 GO
 IF COL_LENGTH('A_DetailAccIdent', 'Map_DetailAccDesc') IS NULL ALTER TABLE A_DetailAccIdent ADD Map_DetailAccDesc AS LTRIM(RTRIM(REPLACE(REPLACE(DetailAccDesc, NCHAR(1610), NCHAR(1740)), NCHAR(1603), NCHAR(1705))))
 GO
+-- Storage locations of an inventory, a tree by LcnPID (frmLocationTree, frmModLcn).
+CREATE TABLE I_Location (
+    LcnID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    LcnCode nvarchar(50) NOT NULL,
+    LcnName nvarchar(200) NULL,
+    InvCode smallint NULL,
+    LcnType smallint NULL,
+    LcnLength float NULL,
+    LcnWidth float NULL,
+    LcnHeight float NULL,
+    LcnBarCode nvarchar(50) NULL,
+    LcnPID int NULL,
+    LcnActive bit NOT NULL DEFAULT 1
+)
+GO
