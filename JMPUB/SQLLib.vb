@@ -18,11 +18,21 @@ Public Module SQLLib
         ' A live transaction brings its own connection (the caller's, or MyCn/MyCn2).
         If Trans IsNot Nothing AndAlso (Trans.Connection Is Nothing OrElse (TypeOf Trans.Connection Is OdbcConnection) <> Second) Then Trans = Nothing
         If Trans Is Nothing Then OpenCn(Second)
+        ' Callers often begin a transaction on MyCn themselves and then pass none: the command joins it.
+        If Trans Is Nothing And Not Second Then Trans = PendingTransaction(MyCn)
         Dim Cmd As IDbCommand
         If Second Then Cmd = New OdbcCommand(Sql, MyCn2) Else Cmd = New SqlCommand(Sql, MyCn)
         If Trans IsNot Nothing Then Cmd.Connection = Trans.Connection : Cmd.Transaction = Trans
         Cmd.CommandTimeout = If(TimeOut > 0, TimeOut, 0)
         Return Cmd
+    End Function
+
+    ' The transaction open on a connection (SqlClient keeps it on its inner connection), or Nothing.
+    Private Function PendingTransaction(ByVal Cn As SqlConnection) As SqlTransaction
+        Const F As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim Inner As Object = Cn.GetType.GetProperty("InnerConnection", F)?.GetValue(Cn)
+        Dim Cur As Object = Inner?.GetType.GetProperty("CurrentTransaction", F)?.GetValue(Inner)
+        Return TryCast(Cur?.GetType.GetProperty("Parent", F)?.GetValue(Cur), SqlTransaction)
     End Function
 
     Private Sub SetError(ByVal Ex As Exception, ByVal Sql As String, ByVal ErrLevel As Integer, ByVal Show As Boolean)
