@@ -186,14 +186,13 @@ namespace C1.Win.C1Ribbon
     public class C1Ribbon : Control, ISupportInitialize
     {
         readonly ToolStrip heads = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden };
-        readonly ToolStrip body = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden, ImageScalingSize = new Size(32, 32), LayoutStyle = ToolStripLayoutStyle.Flow, MinimumSize = new Size(0, 60) };
+        readonly ToolStrip body = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden, ImageScalingSize = new Size(32, 32), LayoutStyle = ToolStripLayoutStyle.Flow, AutoSize = false };
         RibbonTab selected; bool init, minimized; RibbonApplicationMenu appMenu;
         public C1Ribbon()
         {
             Dock = DockStyle.Top;
             Controls.Add(body); Controls.Add(heads);
             Tabs.Changed = Rebuild;
-            body.SizeChanged += (s, e) => Height = 0;
         }
         public ChangingCollection<RibbonTab> Tabs { get; } = new ChangingCollection<RibbonTab>();
         public RibbonTab SelectedTab { get => selected; set { selected = value; Rebuild(); } }
@@ -207,8 +206,16 @@ namespace C1.Win.C1Ribbon
         public VisualStyle VisualStyle { get; set; }
         public void BeginInit() => init = true;
         public void EndInit() { init = false; Rebuild(); }
+        // The height the groups' buttons take when they flow over the given width, so Bottom is where the MDI area starts.
         protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
-            => base.SetBoundsCore(x, y, width, heads.Height + (minimized ? 0 : body.Height), specified);
+        {
+            int h = 60;
+            base.SetBoundsCore(x, y, width, Height, specified);
+            body.PerformLayout();
+            foreach (ToolStripItem i in body.Items) if (i.Available) h = Math.Max(h, i.Bounds.Bottom + body.Padding.Bottom + 2);
+            body.Height = h;
+            base.SetBoundsCore(x, y, width, heads.Height + (minimized ? 0 : h), specified);
+        }
 
         internal void Rebuild()
         {
@@ -227,6 +234,7 @@ namespace C1.Win.C1Ribbon
                 if (body.Items.Count > 0) body.Items.Add(new ToolStripSeparator());
                 foreach (var i in g.Items) body.Items.Add(i.Tsi);
             }
+            Height = 0;
         }
     }
 
