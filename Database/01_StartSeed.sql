@@ -27,6 +27,6 @@ GO
 INSERT INTO I_InvClass (invClassCode, invClassName) VALUES (1, N'انبار')
 INSERT INTO I_InvClass (invClassCode, invClassName) VALUES (2, N'شعبه')
 INSERT INTO A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass, GroupId) VALUES (1001, N'انبار مركزي', 1, NULL)
-INSERT INTO Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag) VALUES (1, N'انبار مركزي', N'', 1001, 1, 0, 1, 1)
+INSERT INTO Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SalesAllow) VALUES (1, N'انبار مركزي', N'', 1001, 1, 0, 1, 1, 0)
 INSERT INTO I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) SELECT SysCode, 1, 1, 1 FROM Z_Systems
 GO

@@ -133,7 +133,9 @@ Public Module Tools
 
     ' Centers the form in its MDI parent's client area, or on the screen.
     Public Sub CntFrm(ByVal Frm As Form)
-        Dim Area As Size = If(Frm.MdiParent IsNot Nothing, Frm.MdiParent.ClientSize, Screen.PrimaryScreen.WorkingArea.Size)
+        ' An MDI child is centred in the MDI area (below the main window's ribbon), other forms on the screen.
+        Dim Mdi As Control = If(Frm.MdiParent Is Nothing, Nothing, Frm.MdiParent.Controls.OfType(Of MdiClient).FirstOrDefault)
+        Dim Area As Size = If(Mdi IsNot Nothing, Mdi.ClientSize, Screen.PrimaryScreen.WorkingArea.Size)
         Frm.StartPosition = FormStartPosition.Manual
         Frm.Left = Math.Max(0, (Area.Width - Frm.Width) \ 2)
         Frm.Top = Math.Max(0, (Area.Height - Frm.Height) \ 2)
