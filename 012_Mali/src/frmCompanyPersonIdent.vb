@@ -15,7 +15,7 @@ Friend Class frmCompanyPersonIdent
 	Dim UserAcR As Pub1.typAccess
 	Dim varDetailDescChangeFlag As Boolean
 
-    Dim ChildFrm As New frmCreditCompany
+    Dim ChildFrm As New Sale.frmCreditCompany
     Dim userAcrCredit As Pub1.typAccess
 
 	Private Sub CompanyCode_Valid()
