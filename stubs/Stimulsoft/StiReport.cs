@@ -1,6 +1,6 @@
 // Stands in for the Stimulsoft report engine (Stimulsoft.Report.StiReport, Components.StiPage/StiText)
 // as 007_RP's cheque printing and cheque list call it. The template (cheque.mrt) is not here: a text the
-// code asks for by name is added to the first page below the previous one; Show draws the enabled texts
+// code asks for by name is added to the first page below the previous one; Show places the enabled texts
 // with their fonts, and the registered data as tables, in a preview window that can print them.
 using System;
 using System.Collections.Generic;
@@ -103,7 +103,8 @@ namespace Stimulsoft.Report
         {
             var form = new Form { Text = file, Width = 900, Height = 600 };
             var page = new Panel { Dock = DockStyle.Fill, BackColor = Color.White, AutoScroll = true };
-            page.Paint += (s, e) => DrawTexts(e.Graphics, PointF.Empty);
+            foreach (var t in Pages[0].Components.OfType<StiText>().Where(t => t.Enabled))
+                page.Controls.Add(new Label { Name = t.Name, Text = t.Text, Font = t.Font, AutoSize = true, Location = Point.Round(t.Location) });
             foreach (var d in data)
                 page.Controls.Add(new DataGridView { Dock = DockStyle.Top, Height = 400, DataSource = d.Value, ReadOnly = true, AllowUserToAddRows = false });
             var print = new Button { Text = "چاپ", Dock = DockStyle.Top };
