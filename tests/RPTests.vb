@@ -14,4 +14,35 @@ Public Class RPTests
                    Assert.True(F.IsDisposed)
                End Sub)
     End Sub
+    ' The payment screen's cheque print (toolbar "چاپ چک") previews the cheque leaf: amount and date in words, and the payee line (by default the voucher's description).
+    <Fact>
+    Public Sub ChequePrintPreviewsTheAmountAndDateInWordsAndThePayee()
+        Dim Texts As New Dictionary(Of String, String)
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim F As New RP.frmRecPay_new With {.accessOpCode = 2}
+                   Dialogs.Answering(Sub() F.outcall(2, 1))
+                   F.StrCheqDate.Text = "1405/10/15"
+                   F.ntxtPrice.Value = 12500000
+                   F.DetailDesc1.Text = "شرکت پارس فولاد"
+                   F.CheqNo.Text = "778899"
+                   F.Description.Text = "در وجه شرکت پارس فولاد"
+                   Dim Boxes = Dialogs.Answering(Of RP.FrmCheqPrint)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+                       Sub(P)
+                           P.button1.PerformClick()
+                           Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text = "cheque.mrt")
+                           For Each L As Label In V.Controls.Cast(Of Control).SelectMany(Function(C) C.Controls.OfType(Of Label))
+                               Texts(L.Name) = L.Text
+                           Next
+                           V.Close()
+                           P.Close()
+                       End Sub)
+                   F.Close()
+                   Assert.Empty(Boxes)
+               End Sub)
+        Assert.Equal("  دوازده ميليون و پانصد  هزار ریال", Texts("t25"))
+        Assert.Equal("  پانزده دی ماه   يك هزار و چهارصد‌ و پنج", Texts("t24"))
+        Assert.Equal("در وجه شرکت پارس فولاد", Texts("t26"))
+        Assert.Equal("1405", Texts("t23") & Texts("t22") & Texts("t21") & Texts("t20"))
+    End Sub
 End Class
