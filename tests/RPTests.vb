@@ -43,6 +43,7 @@ Public Class RPTests
         Assert.Equal("  دوازده ميليون و پانصد  هزار ریال", Texts("t25"))
         Assert.Equal("  پانزده دی ماه   يك هزار و چهارصد‌ و پنج", Texts("t24"))
         Assert.Equal("در وجه شرکت پارس فولاد", Texts("t26"))
+        Assert.Equal("#", Texts("t1"))
         Assert.Equal("1405", Texts("t23") & Texts("t22") & Texts("t21") & Texts("t20"))
     End Sub
 End Class

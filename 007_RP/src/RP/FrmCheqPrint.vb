@@ -99,8 +99,10 @@ Public Class FrmCheqPrint
         SetFontNumber(GetStyleNumber)
         SetFont(GetStyle)
         ' The words are computed again because the TextChanged run raised by setting TXT_Amount
-        ' used AmountStringType before GetStyle loaded it from cTemplate.
+        ' used AmountStringType before GetStyle loaded it from cTemplate; the digit boxes likewise
+        ' got CharSupport before GetStyleNumber loaded it.
         GetAmountString()
+        SetNumberAmountFieldStyle()
         ' The Load handler runs inside this modal call, after every step above.
         Me.ShowDialog(OwnerForm)
     End Sub
