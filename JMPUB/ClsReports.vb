@@ -46,7 +46,7 @@ Public Class ClsReports
         Return TypeId = 4 Or TypeId = 5
     End Function
     Private Shared Function IsNumber(ByVal TypeId As Integer) As Boolean
-        Return TypeId = 1 Or TypeId = 2 Or TypeId = 3
+        Return TypeId = 1 Or TypeId = 3
     End Function
 #End Region
 
