@@ -44,8 +44,9 @@ namespace DevExpress.XtraPivotGrid
     public class PivotGridFieldBase : Component
     {
         public static FormatInfo DefaultDecimalFormat { get; } = new FormatInfo();
-        public string FieldName { get; set; } = ""; public string Caption { get; set; } = ""; public string Name { get; set; }
-        PivotArea area = PivotArea.FilterArea; int areaIndex = -1; bool visible = true;
+        public string FieldName { get; set; } = ""; public string Name { get; set; }
+        PivotArea area = PivotArea.FilterArea; int areaIndex = -1; bool visible = true; string caption = "";
+        public string Caption { get => caption; set { caption = value; Owner?.FieldChanged(); } }
         internal PivotGridControl Owner;
         public PivotArea Area { get => area; set { area = value; Owner?.FieldChanged(); } }
         public int AreaIndex { get => areaIndex; set { areaIndex = value; Owner?.FieldChanged(); } }
