@@ -69,8 +69,9 @@ Public Class ReportViewTests
                            G.viewButton.PerformClick()
                            Dim V As frmreportview = Application.OpenForms.OfType(Of frmreportview).Single
                            Dim Rows = CType(V.viewGrid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("GoodCode"))).ToArray
+                           Dim Captions = V.viewGrid.Fields.Select(Function(F) F.Caption).ToArray
                            V.Close()
-                           Assert.Equal({"كد كالا", "نام كالا", "طبقه", "واحد"}, V.viewGrid.Fields.Select(Function(F) F.Caption).ToArray)
+                           Assert.Equal({"كد كالا", "نام كالا", "طبقه", "واحد"}, Captions)
                            If Code = "" Then Assert.Equal(CInt(TestDb.Scalar("Select Count(*) From Good")), Rows.Length) Else Assert.Equal({Code}, Rows)
                        Finally
                            G.Close()
