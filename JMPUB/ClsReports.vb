@@ -168,7 +168,7 @@ Public Class ClsReports
         If operatorIsSelected Then Grid.TextMatrix(Grid.Row, 3) = Txt(rsOperator.Rows(0), "operatorDesc")
     End Sub
 
-    ' Row's parameter value (column 13) and condition text (column 14) from its operator and values.
+    ' Row's parameter value (column 13) and condition text (column 14) from its operator and values; the row joins the title checked.
     Public Sub makeRowCondition(ByVal Row As Integer, ByVal Grid As Object, ByVal Rs As DataTable, ByVal txtRecordNumber As Object, ByVal reportTitle As Object)
         Dim F As DataRow = Field(Grid, Rs, Row)
         Dim V1 As String = Cell(Grid, Row, 4), V2 As String = Cell(Grid, Row, 5)
@@ -178,6 +178,7 @@ Public Class ClsReports
         Dim Text As String = Cell(Grid, Row, 1) & " " & Cell(Grid, Row, 3) & " " & V1
         If V2 <> "" And Not collock(5) Then Text &= " تا " & V2
         Grid.TextMatrix(Row, 14) = Trim(Text)
+        SetChecked(Grid, Row, True)
         makeRepTitle(Grid, reportTitle)
     End Sub
 
