@@ -59,7 +59,7 @@ Public Class ReportViewTests
                End Sub)
     End Sub
 
-    ' Unfiltered the pivot view holds every good; a code typed as parameter leaves that good alone.
+    ' Unfiltered the pivot view holds every good; a code typed as parameter leaves that good alone and names it in the title.
     <Fact>
     Public Sub ViewShowsTheGoodsAndAParameterNarrowsThem()
         Ui.Run(Sub()
@@ -70,7 +70,9 @@ Public Class ReportViewTests
                            Dim V As frmreportview = Application.OpenForms.OfType(Of frmreportview).Single
                            Dim Rows = CType(V.viewGrid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) CStr(R("GoodCode"))).ToArray
                            Dim Captions = V.viewGrid.Fields.Select(Function(F) F.Caption).ToArray
+                           Dim Title = V.ViewreportTitle.Text
                            V.Close()
+                           Assert.Equal(If(Code = "", "فهرست كالاها", "فهرست كالاها(كد كالا مساوی 1002)"), Title)
                            Assert.Equal({"كد كالا", "نام كالا", "طبقه", "واحد"}, Captions)
                            If Code = "" Then Assert.Equal(CInt(TestDb.Scalar("Select Count(*) From Good")), Rows.Length) Else Assert.Equal({Code}, Rows)
                        Finally
