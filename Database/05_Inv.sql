@@ -79,7 +79,9 @@ CREATE TABLE GoodRDBase (
     ItemDesc1 nvarchar(200) NULL,
     ItemDesc2 nvarchar(200) NULL,
     ItemDesc5 nvarchar(200) NULL,
-    RowDesc nvarchar(500) NULL
+    RowDesc nvarchar(500) NULL,
+    BatchYear nvarchar(4) NULL,
+    BatchNo int NULL
 )
 GO
 -- Name of a base type (BaseType is made by a later script, so views reach it through this function).
@@ -98,12 +100,23 @@ BEGIN
     RETURN (SELECT ISNULL(SUM(Amount), 0) FROM GoodRecDlv WHERE BaseItemID = @Id)
 END
 GO
+-- Whether a base type lets receipts/deliveries update the moved amount of its rows (BaseType.CompleteAmountUpdateFlag).
+CREATE FUNCTION dbo.G_fnBaseTypeCompUpdate (@TypeNo smallint)
+RETURNS bit
+AS
+BEGIN
+    RETURN (SELECT CompleteAmountUpdateFlag FROM BaseType WHERE TypeNo = @TypeNo)
+END
+GO
 -- Request rows with their header and good (frmFactAuto shows them per idGRDB); CompAmount: what receipts/deliveries have already moved against the row.
 CREATE VIEW GoodRDBaseV
 AS
 SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, dbo.G_fnBaseTypeDsc(B.TypeNo) AS TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
        H.BaseDate, H.StrDate, H.CompFlag, dbo.G_fnBaseItemComp(B.Id) AS CompAmount,
-       B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc
+       B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc,
+       H.Description, H.TGCode, B.BatchYear, B.BatchNo, dbo.G_fnBaseItemComp(B.Id) AS CompeletedAmount,
+       CASE WHEN dbo.G_fnBaseItemComp(B.Id) > ISNULL(B.Amount, 0) THEN dbo.G_fnBaseItemComp(B.Id) - ISNULL(B.Amount, 0) ELSE 0 END AS CompOverAmount,
+       ISNULL(dbo.G_fnBaseTypeCompUpdate(B.TypeNo), 0) AS CompleteAmountUpdateFlag
 FROM GoodRDBase B
 JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo
 LEFT JOIN Good G ON G.GoodCode = B.GoodCode

@@ -185,6 +185,8 @@ CREATE TABLE Fact (
     SysCode smallint NULL,
     PrintCount int NOT NULL DEFAULT 0,
     idGRDB int NULL,
+    PaidPrice float NOT NULL DEFAULT 0,
+    idFact int IDENTITY(1,1) NOT NULL,
     PRIMARY KEY (TypeNo, FinancYear, FactNo)
 )
 GO
@@ -201,6 +203,10 @@ CREATE TABLE FactItem1 (
     Price float NULL,
     TotPrice float NULL,
     RowDesc nvarchar(500) NULL,
+    creditDays int NULL,
+    RedPercent float NULL,
+    AddPercent float NULL,
+    RD_UID int NULL,
     PRIMARY KEY (TypeNo, FinancYear, FactNo, FactRowId)
 )
 GO
@@ -312,4 +318,15 @@ GO
 CREATE VIEW vwCompanyPersonels
 AS
 SELECT PersonID, CompanyCode, LName, Position, Credit AS CaseCredit, [Date], SetID FROM CompanyPersonels
+GO
+-- 013 archive viewer
+-- Additions and deductions of an invoice (the archive viewer joins them to the invoice).
+CREATE TABLE FactItem2 (
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    FactNo int NOT NULL,
+    FactRowId int NOT NULL,
+    Price float NOT NULL DEFAULT 0,
+    PRIMARY KEY (TypeNo, FinancYear, FactNo, FactRowId)
+)
 GO

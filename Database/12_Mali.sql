@@ -13,6 +13,7 @@ CREATE TABLE A_AccDocuments (
     OKUserCode int NULL,
     DocStatus smallint NOT NULL DEFAULT 0,
     DocOpCode int NULL,
+    InsertDate datetime NOT NULL DEFAULT GETDATE(),
     PRIMARY KEY (FinancYear, TempDocNo)
 )
 GO

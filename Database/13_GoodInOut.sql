@@ -113,7 +113,10 @@ CREATE TABLE GoodRecDlv (
     prodBatchNo int NULL,
     prodBatchYear nvarchar(4) NULL,
     LcnCodeS nvarchar(50) NULL,
-    LcnID int NULL
+    LcnID int NULL,
+    MatPrice float NULL,
+    OverPrice float NULL,
+    WagePrice float NULL
 )
 GO
 -- Batches (serials) of a good per financial year.
@@ -127,6 +130,7 @@ CREATE TABLE G_GoodBatch (
     strExpireDate nvarchar(10) NULL,
     ExpireType smallint NOT NULL DEFAULT 0,
     closed bit NOT NULL DEFAULT 0,
+    InvPlace nvarchar(50) NULL,
     PRIMARY KEY (FinancYear, GoodCode, BatchNo)
 )
 GO
@@ -197,7 +201,8 @@ SELECT h.idRD, d.RD_UID, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, t.
     h.SerialNo, h.DetailCode, h.PrjDetCode, h.RecDeliver, h.TGCode, h.UserCode, h.AutoDocNo, h.idEstDoc, d.ItemRow, d.GoodCode, g.GoodName,
     g.CountUnit, g.SecondUnit, ISNULL(g.UnitsRatio, 1) AS UnitsRatio, g.GID AS GGId, d.Amount, d.SecondAmount, d.Fee, d.Price, d.RowDesc,
     d.BaseType, d.BaseInv, d.BaseTypeNo, d.BaseYear, d.BaseNo, d.BaseItemID, d.BaseItemRow, d.idBaseRD AS IdBaseRD, d.BatchNo, d.BatchYear,
-    d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID
+    d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID,
+    t.BackFlag, ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS CompeletedAmount, d.MatPrice, d.OverPrice, d.WagePrice
 FROM GoodRecDlvH h
 JOIN GoodRecDlv d ON d.idRD = h.idRD
 LEFT JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
@@ -331,4 +336,23 @@ SELECT DISTINCT b.RDType, b.FinancYear, b.RDNo, b.InvCode, c.RDType AS DRType, c
 FROM GoodRecDlv b
 JOIN GoodRecDlv c ON c.idBaseRD = b.RD_UID AND c.idRD <> b.idRD
 LEFT JOIN Inventory i ON i.InvCode = c.InvCode
+GO
+-- 013 archive viewer
+-- Every cheque with its last status change up to @Date (frmDataView mode 5 filters on StatusDate, ReceiveNo and StatusCode).
+CREATE FUNCTION dbo.rcp_grPayCheqLastStatus (@Date int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT D.DevName, R.FinancYear, R.CheqNo, R.strCheqDate AS StrCheqDate, R.Account, R.Price, R.ReceiveNo, R.DetailCode2 AS DetailCode, DB.DetailAccDesc,
+       (SELECT TOP 1 I.DetailCode1 FROM RecPayItem I WHERE I.idRP = R.idRP ORDER BY I.idRow) AS DetailCode1,
+       (SELECT TOP 1 DP.DetailAccDesc FROM RecPayItem I JOIN A_DetailAccIdent DP ON DP.DetailAccCode = I.DetailCode1 WHERE I.idRP = R.idRP ORDER BY I.idRow) AS DetailAccDesc1,
+       S.Description, S.SerialNo, T.StatusName, S.StrStatusDate, NULL AS StatusTime, S.TempDocNo AS docNo, U.UserName, R.BankName, S.StatusDate, S.StatusCode
+FROM RecPay R
+JOIN R_Device D ON D.DevID = R.DevID AND D.DevType = 1
+JOIN R_RPStatus S ON S.idStatus = (SELECT TOP 1 S2.idStatus FROM R_RPStatus S2 WHERE S2.idRP = R.idRP AND ISNULL(S2.StatusDate, 0) <= @Date ORDER BY S2.StatusDate DESC, S2.idStatus DESC)
+LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode
+LEFT JOIN A_DetailAccIdent DB ON DB.DetailAccCode = R.DetailCode2
+LEFT JOIN R_RPStatusHeader SH ON SH.idRPS = S.idRPS
+LEFT JOIN Z_Users U ON U.UserCode = SH.UserCode
+)
 GO

@@ -251,7 +251,7 @@ Partial Friend Class frmDataView
                 Else
                     Cluase = " Where " + IIf(_LCluase.Trim = "", " ", _LCluase + " And ") + "  R.ReceiveNo BetWeen " + Val(txtDocF.Text).ToString() & " And " & Val(txtDocTo.Text).ToString()
                 End If
-                Cluase &= " And R.StatusCode " & CmbAct.Text & CmbOtherClause.SelectedValue.ToString()
+                If CmbOtherClause.SelectedValue IsNot Nothing AndAlso CmbAct.Text <> "" Then Cluase &= " And R.StatusCode " & CmbAct.Text & CmbOtherClause.SelectedValue.ToString()
 
                 Dim Ds As DataTable
                 Ds = SQLLib.SelectX(_LQuery + Cluase, Nothing, _LOrder, True)
