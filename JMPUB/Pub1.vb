@@ -349,7 +349,7 @@ Public Module Pub1
         enmCallFrmForms = 26
         EnuOrderCount = 27
         EnuReceiptCount1 = 28
-        Exec = 29
+        Exec = 1
         e_Normal = 30
         FormNormal = 31
         frmGoodDelivery = 32
