@@ -229,7 +229,7 @@ Public Module Pub1
         ShowMode = 1
         dsplyOnly = 1
         mView = 1
-        sfsView = 1
+        sfsView = 3
         EnmBrowseState = 1
         EnmNavigateState = 1
         Add = 2
@@ -238,7 +238,7 @@ Public Module Pub1
         mAddnew = 2
         sfsAddNew = 2
         EnmAppendState = 2
-        dataIntering = 2
+        dataIntering = 3
         Edit = 3
         EDITFS = 3
         MODIFY = 3
