@@ -356,3 +356,12 @@ LEFT JOIN R_RPStatusHeader SH ON SH.idRPS = S.idRPS
 LEFT JOIN Z_Users U ON U.UserCode = SH.UserCode
 )
 GO
+-- Lines of base documents (GoodRDBase, base class 3) as bases of receipts/deliveries and as frmGRDB's grid, with what vouchers already took of them.
+CREATE VIEW G_GRD_vwBase
+AS
+SELECT v.BaseId AS Id, v.idGRDB, v.TypeNo, v.TypeDsc, v.FinancYear, v.RDBaseNo, v.InvCode, v.BaseDate, v.StrDate, v.DetailCode1, v.DetailCode2,
+    v.ItemRow, v.ItemRow AS BaseItemRow, v.GoodCode, v.GoodName, g.CountUnit, v.Amount, v.SecondAmount, v.Fee, v.RowDesc, v.BatchNo, v.BatchYear,
+    v.CompAmount AS compeletedAmount
+FROM GoodRDBaseV v
+LEFT JOIN Good g ON g.GoodCode = v.GoodCode
+GO

@@ -63,7 +63,10 @@ Friend Class frmGRDB
             DetailCode2.Text = Tools.NullCheck(.Item("DetailCode2"), "")
             txtDesc.Text = Tools.NullCheck(.Item("Description"), "")
         End With
-        Tools.ReportFGTable(DevTools.ParamSelect("SELECT * FROM G_GRD_vwBase WHERE TypeNo = @p0 AND FinancYear = @p1 AND RDBaseNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pRDBaseNo), fgList, False, True, False, -1, 1)
+        Dim Rows As DataTable = DevTools.ParamSelect("SELECT * FROM G_GRD_vwBase WHERE TypeNo = @p0 AND FinancYear = @p1 AND RDBaseNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pRDBaseNo)
+        fgList.Cols = Rows.Columns.Count
+        For C As Integer = 0 To Rows.Columns.Count - 1 : fgList.ColKey(C) = Rows.Columns(C).ColumnName : fgList.TextMatrix(0, C) = Rows.Columns(C).ColumnName : Next
+        Tools.ReportFGTable(Rows, fgList, False, True, False, -1, 1)
         Me.Text = "مبنا " & dcmTypeNo.Text & " - " & pRDBaseNo
         If OwnerForm Is Nothing Then Me.Show() Else Me.Show(OwnerForm)
     End Sub
