@@ -36,12 +36,12 @@ Public Class DataViewTests
     Public Sub VoucherArchiveListsTheVoucherAndViewOpensItInTheVoucherScreen()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("If Not Exists (Select * From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9101) Begin " &
-                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9101, N'سند آرشيو', 20100, N'1405/01/11', 3, 1) " &
+                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9101, N'سند آرشيو خريد و فروش كالاي انبار مركزي براي دوره اول سال مالي جاري', 20100, N'1405/01/11', 3, 1) " &
                         "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9101, 11101, N'بدهكار آرشيو', 700, 0) " &
                         "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9101, 61101, N'بستانكار آرشيو', 0, 700) End")
         Listed("مرور اسناد", "ArticleDesc", "بستانكار آرشيو", Sub(D)
             Assert.Equal(2, Enumerable.Range(0, D.EqGrid.RowCount).Count(Function(R) Equals(D.EqGrid.GetRowCellValue(R, "TempDocNo"), 9101)))
-            Assert.Equal("سند آرشيو", D.EqGrid.GetFocusedRowCellValue("DocDesc"))
+            Assert.Equal("سند آرشيو خريد و فروش كالاي انبار مركزي براي دوره اول سال مالي جاري", D.EqGrid.GetFocusedRowCellValue("DocDesc"))
             Dim V = Viewed(Of RP.frmDocumentRecodring)(D)
             Try
                 Assert.Equal("9101", V.TempDocNo.Text)

@@ -168,7 +168,7 @@ L0:
 
             If isVisible Then
                 If EqGrid.CalcColumnBestWidth(EqGrid.Columns(i)) > 200 Then
-                    EqGrid.Columns("Article").Width = 200
+                    EqGrid.Columns(i).Width = 200
                 End If
             End If
             EqGrid.Columns(i).BestFit()
