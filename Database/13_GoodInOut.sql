@@ -365,3 +365,107 @@ SELECT v.BaseId AS Id, v.idGRDB, v.TypeNo, v.TypeDsc, v.FinancYear, v.RDBaseNo, 
 FROM GoodRDBaseV v
 LEFT JOIN Good g ON g.GoodCode = v.GoodCode
 GO
+-- Persian date (yyyy/mm/dd) of a moment; day 1 of dbo.NtoD is 1971-03-21 (1350/01/01).
+CREATE FUNCTION dbo.Sdate (@D datetime)
+RETURNS nvarchar(10)
+AS
+BEGIN
+    RETURN dbo.NtoD(DATEDIFF(day, '19710321', @D) + 1)
+END
+GO
+-- Change logs that frmGoodInOut and frmDocumentRecodring show through frmDataView: a header row per insert (Ins), update (Up) or delete (Del); the lines as they were written.
+CREATE TABLE Z_ArchGoodRecDlvH (
+    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    actionDate datetime NOT NULL DEFAULT GETDATE(),
+    UserCode int NULL,
+    hostName nvarchar(128) NULL,
+    appName nvarchar(128) NULL,
+    SAction nvarchar(3) NOT NULL,
+    RDType smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    InvCode smallint NOT NULL,
+    RDNo int NOT NULL,
+    StrDate nvarchar(10) NULL,
+    TypeNo smallint NULL,
+    Description nvarchar(500) NULL,
+    SerialNo nvarchar(50) NULL,
+    BaseTypeNo smallint NULL,
+    BaseYear nvarchar(4) NULL,
+    BaseNo int NULL,
+    DetailCode int NULL,
+    PrjDetCode int NULL,
+    RecDeliver nvarchar(100) NULL,
+    Driver nvarchar(100) NULL,
+    BarNo nvarchar(50) NULL,
+    Cost float NULL,
+    Distance int NULL,
+    Machine nvarchar(100) NULL,
+    Plak nvarchar(50) NULL,
+    InsertDate datetime NULL
+)
+GO
+CREATE TABLE Z_ArchGoodRecDlv (
+    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    actionDate datetime NOT NULL DEFAULT GETDATE(),
+    RDType smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    InvCode smallint NOT NULL,
+    RDNo int NOT NULL,
+    ItemRow int NULL,
+    GoodCode nvarchar(30) NULL,
+    Amount float NULL,
+    SecondAmount float NULL,
+    Price float NULL,
+    BaseTypeNo smallint NULL,
+    BaseYear nvarchar(4) NULL,
+    BaseNo int NULL
+)
+GO
+CREATE TABLE Z_ArchA_AccDocuments (
+    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    actionDate datetime NOT NULL DEFAULT GETDATE(),
+    userId nvarchar(50) NULL,
+    hostName nvarchar(128) NULL,
+    appName nvarchar(128) NULL,
+    SAction nvarchar(3) NOT NULL,
+    AutoFlag tinyint NULL,
+    DocStatus smallint NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    TempDocNo int NOT NULL,
+    AlDocNo int NULL,
+    TotalDocNo int NULL,
+    StrDocDate nvarchar(10) NULL,
+    InsertDate datetime NULL,
+    SystemCode smallint NULL,
+    UserCode int NULL,
+    DocOpCode int NULL,
+    DocDesc nvarchar(500) NULL
+)
+GO
+CREATE TRIGGER Z_trArchGoodRecDlvH ON GoodRecDlvH AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+    INSERT INTO Z_ArchGoodRecDlvH (UserCode, hostName, appName, SAction, RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate)
+    SELECT UserCode, HOST_NAME(), APP_NAME(), CASE WHEN EXISTS (SELECT 1 FROM deleted) THEN 'Up' ELSE 'Ins' END, RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate FROM inserted
+    INSERT INTO Z_ArchGoodRecDlvH (UserCode, hostName, appName, SAction, RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate)
+    SELECT UserCode, HOST_NAME(), APP_NAME(), 'Del', RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate FROM deleted WHERE NOT EXISTS (SELECT 1 FROM inserted)
+END
+GO
+CREATE TRIGGER Z_trArchGoodRecDlv ON GoodRecDlv AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+    INSERT INTO Z_ArchGoodRecDlv (RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, SecondAmount, Price, BaseTypeNo, BaseYear, BaseNo)
+    SELECT RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, SecondAmount, Price, BaseTypeNo, BaseYear, BaseNo FROM inserted
+END
+GO
+CREATE TRIGGER Z_trArchA_AccDocuments ON A_AccDocuments AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+    INSERT INTO Z_ArchA_AccDocuments (userId, hostName, appName, SAction, AutoFlag, DocStatus, FinancYear, TempDocNo, AlDocNo, TotalDocNo, StrDocDate, InsertDate, SystemCode, UserCode, DocOpCode, DocDesc)
+    SELECT U.UserID, HOST_NAME(), APP_NAME(), CASE WHEN EXISTS (SELECT 1 FROM deleted) THEN 'Up' ELSE 'Ins' END, i.AutoFlag, i.DocStatus, i.FinancYear, i.TempDocNo, i.AlDocNo, i.TotalDocNo, i.strDocDate, i.InsertDate, i.SystemCode, i.UserCode, i.DocOpCode, i.DocDesc
+    FROM inserted i LEFT JOIN Z_Users U ON U.UserCode = i.UserCode
+    INSERT INTO Z_ArchA_AccDocuments (userId, hostName, appName, SAction, AutoFlag, DocStatus, FinancYear, TempDocNo, AlDocNo, TotalDocNo, StrDocDate, InsertDate, SystemCode, UserCode, DocOpCode, DocDesc)
+    SELECT U.UserID, HOST_NAME(), APP_NAME(), 'Del', d.AutoFlag, d.DocStatus, d.FinancYear, d.TempDocNo, d.AlDocNo, d.TotalDocNo, d.strDocDate, d.InsertDate, d.SystemCode, d.UserCode, d.DocOpCode, d.DocDesc
+    FROM deleted d LEFT JOIN Z_Users U ON U.UserCode = d.UserCode WHERE NOT EXISTS (SELECT 1 FROM inserted)
+END
+GO

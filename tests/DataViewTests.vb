@@ -128,4 +128,22 @@ Public Class DataViewTests
             Assert.Equal(Before, Application.OpenForms.Count)
         End Sub)
     End Sub
+
+    ' The receipt's change log (frmGoodInOut's "changes" button) shows the archive the triggers kept: its insert, then an edit.
+    <Fact>
+    Public Sub ReceiptChangeLogListsItsInsertAndItsEdit()
+        SeedReceiptAndDelivery()
+        SQLLib.ExecuteX("Update GoodRecDlvH Set Description = N'آرشيو اصلاح شده' Where RDType = 1 And FinancYear = N'1405' And RDNo = 9101")
+        MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            G.mseFinancYear.Text = "1405" : G.txtInvCode.Text = "1" : G.mseRDNo.Text = "9101"
+            Dim Log As New List(Of String)
+            Dialogs.Answering(Of frmDataView)(Sub() G.CmdDocChanges.PerformClick(), Sub(D)
+                Log.AddRange(Enumerable.Range(0, D.EqGrid.RowCount).Select(Function(R) Convert.ToString(D.EqGrid.GetRowCellValue(R, "SAction")) & ":" & Convert.ToString(D.EqGrid.GetRowCellValue(R, "Description"))))
+                D.Close()
+            End Sub)
+            Assert.Contains("ایجاد:آرشيو 1", Log)
+            Assert.Contains("اصلاح:آرشيو اصلاح شده", Log)
+        End Sub)
+    End Sub
 End Class
