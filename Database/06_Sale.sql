@@ -204,9 +204,6 @@ CREATE TABLE FactItem1 (
     TotPrice float NULL,
     RowDesc nvarchar(500) NULL,
     creditDays int NULL,
-    RedPercent float NULL,
-    AddPercent float NULL,
-    RD_UID int NULL,
     PRIMARY KEY (TypeNo, FinancYear, FactNo, FactRowId)
 )
 GO

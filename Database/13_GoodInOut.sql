@@ -365,14 +365,6 @@ SELECT v.BaseId AS Id, v.idGRDB, v.TypeNo, v.TypeDsc, v.FinancYear, v.RDBaseNo, 
 FROM GoodRDBaseV v
 LEFT JOIN Good g ON g.GoodCode = v.GoodCode
 GO
--- Persian date (yyyy/mm/dd) of a moment; day 1 of dbo.NtoD is 1971-03-21 (1350/01/01).
-CREATE FUNCTION dbo.Sdate (@D datetime)
-RETURNS nvarchar(10)
-AS
-BEGIN
-    RETURN dbo.NtoD(DATEDIFF(day, '19710321', @D) + 1)
-END
-GO
 -- Change logs that frmGoodInOut and frmDocumentRecodring show through frmDataView: a header row per insert (Ins), update (Up) or delete (Del); the lines as they were written.
 CREATE TABLE Z_ArchGoodRecDlvH (
     idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
