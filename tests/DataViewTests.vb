@@ -133,17 +133,17 @@ Public Class DataViewTests
     <Fact>
     Public Sub ReceiptChangeLogListsItsInsertAndItsEdit()
         SeedReceiptAndDelivery()
-        SQLLib.ExecuteX("Update GoodRecDlvH Set Description = N'آرشيو اصلاح شده' Where RDType = 1 And FinancYear = N'1405' And RDNo = 9101")
+        SQLLib.ExecuteX("Update GoodRecDlvH Set SerialNo = N'S-9101' Where RDType = 1 And FinancYear = N'1405' And RDNo = 9101")
         MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
             Dim G = CType(F, frmGoodInOut)
             G.mseFinancYear.Text = "1405" : G.txtInvCode.Text = "1" : G.mseRDNo.Text = "9101"
             Dim Log As New List(Of String)
             Dialogs.Answering(Of frmDataView)(Sub() G.CmdDocChanges.PerformClick(), Sub(D)
-                Log.AddRange(Enumerable.Range(0, D.EqGrid.RowCount).Select(Function(R) Convert.ToString(D.EqGrid.GetRowCellValue(R, "SAction")) & ":" & Convert.ToString(D.EqGrid.GetRowCellValue(R, "Description"))))
+                Log.AddRange(Enumerable.Range(0, D.EqGrid.RowCount).Select(Function(R) Convert.ToString(D.EqGrid.GetRowCellValue(R, "SAction")) & ":" & Convert.ToString(D.EqGrid.GetRowCellValue(R, "SerialNo"))))
                 D.Close()
             End Sub)
-            Assert.Contains("ایجاد:آرشيو 1", Log)
-            Assert.Contains("اصلاح:آرشيو اصلاح شده", Log)
+            Assert.Contains("ایجاد:", Log)
+            Assert.Contains("اصلاح:S-9101", Log)
         End Sub)
     End Sub
 End Class
