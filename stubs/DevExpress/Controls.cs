@@ -117,7 +117,9 @@ namespace DevExpress.XtraEditors.Controls
         public RadioGroupItem(object value, string description) { Value = value; Description = description; }
         public RadioGroupItem(object value, string description, bool enabled) : this(value, description) { Enabled = enabled; }
         public object Value { get; set; }
-        public string Description { get; set; } = "";
+        string description = "";
+        internal Action Changed;
+        public string Description { get => description; set { description = value; Changed?.Invoke(); } }
         public bool Enabled { get; set; } = true;
         public object Tag { get; set; }
     }
@@ -141,6 +143,7 @@ namespace DevExpress.XtraEditors.Controls
     {
         internal int GetItemIndexByValue(object value) { for (int i = 0; i < Count; i++) if (ValueCompare.Same(this[i].Value, value)) return i; return -1; }
         public RadioGroupItem Add(object value, string description) { var r = new RadioGroupItem(value, description); Add(r); return r; }
+        protected override void InsertItem(int index, RadioGroupItem item) { item.Changed = () => Changed?.Invoke(); base.InsertItem(index, item); }
     }
 
     public class ComboBoxItem
