@@ -113,7 +113,10 @@ CREATE TABLE GoodRecDlv (
     prodBatchNo int NULL,
     prodBatchYear nvarchar(4) NULL,
     LcnCodeS nvarchar(50) NULL,
-    LcnID int NULL
+    LcnID int NULL,
+    MatPrice float NULL,
+    OverPrice float NULL,
+    WagePrice float NULL
 )
 GO
 -- Batches (serials) of a good per financial year.
@@ -127,6 +130,7 @@ CREATE TABLE G_GoodBatch (
     strExpireDate nvarchar(10) NULL,
     ExpireType smallint NOT NULL DEFAULT 0,
     closed bit NOT NULL DEFAULT 0,
+    InvPlace nvarchar(50) NULL,
     PRIMARY KEY (FinancYear, GoodCode, BatchNo)
 )
 GO
@@ -197,7 +201,8 @@ SELECT h.idRD, d.RD_UID, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, t.
     h.SerialNo, h.DetailCode, h.PrjDetCode, h.RecDeliver, h.TGCode, h.UserCode, h.AutoDocNo, h.idEstDoc, d.ItemRow, d.GoodCode, g.GoodName,
     g.CountUnit, g.SecondUnit, ISNULL(g.UnitsRatio, 1) AS UnitsRatio, g.GID AS GGId, d.Amount, d.SecondAmount, d.Fee, d.Price, d.RowDesc,
     d.BaseType, d.BaseInv, d.BaseTypeNo, d.BaseYear, d.BaseNo, d.BaseItemID, d.BaseItemRow, d.idBaseRD AS IdBaseRD, d.BatchNo, d.BatchYear,
-    d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID
+    d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID,
+    t.BackFlag, ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS CompeletedAmount, d.MatPrice, d.OverPrice, d.WagePrice
 FROM GoodRecDlvH h
 JOIN GoodRecDlv d ON d.idRD = h.idRD
 LEFT JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
@@ -331,4 +336,128 @@ SELECT DISTINCT b.RDType, b.FinancYear, b.RDNo, b.InvCode, c.RDType AS DRType, c
 FROM GoodRecDlv b
 JOIN GoodRecDlv c ON c.idBaseRD = b.RD_UID AND c.idRD <> b.idRD
 LEFT JOIN Inventory i ON i.InvCode = c.InvCode
+GO
+-- 013 archive viewer
+-- Every cheque with its last status change up to @Date (frmDataView mode 5 filters on StatusDate, ReceiveNo and StatusCode).
+CREATE FUNCTION dbo.rcp_grPayCheqLastStatus (@Date int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT D.DevName, R.FinancYear, R.CheqNo, R.strCheqDate AS StrCheqDate, R.Account, R.Price, R.ReceiveNo, R.DetailCode2 AS DetailCode, DB.DetailAccDesc,
+       (SELECT TOP 1 I.DetailCode1 FROM RecPayItem I WHERE I.idRP = R.idRP ORDER BY I.idRow) AS DetailCode1,
+       (SELECT TOP 1 DP.DetailAccDesc FROM RecPayItem I JOIN A_DetailAccIdent DP ON DP.DetailAccCode = I.DetailCode1 WHERE I.idRP = R.idRP ORDER BY I.idRow) AS DetailAccDesc1,
+       S.Description, S.SerialNo, T.StatusName, S.StrStatusDate, NULL AS StatusTime, S.TempDocNo AS docNo, U.UserName, R.BankName, S.StatusDate, S.StatusCode
+FROM RecPay R
+JOIN R_Device D ON D.DevID = R.DevID AND D.DevType = 1
+JOIN R_RPStatus S ON S.idStatus = (SELECT TOP 1 S2.idStatus FROM R_RPStatus S2 WHERE S2.idRP = R.idRP AND ISNULL(S2.StatusDate, 0) <= @Date ORDER BY S2.StatusDate DESC, S2.idStatus DESC)
+LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode
+LEFT JOIN A_DetailAccIdent DB ON DB.DetailAccCode = R.DetailCode2
+LEFT JOIN R_RPStatusHeader SH ON SH.idRPS = S.idRPS
+LEFT JOIN Z_Users U ON U.UserCode = SH.UserCode
+)
+GO
+-- Lines of base documents (GoodRDBase, base class 3) as bases of receipts/deliveries and as frmGRDB's grid, with what vouchers already took of them.
+CREATE VIEW G_GRD_vwBase
+AS
+SELECT v.BaseId AS Id, v.idGRDB, v.TypeNo, v.TypeDsc, v.FinancYear, v.RDBaseNo, v.InvCode, v.BaseDate, v.StrDate, v.DetailCode1, v.DetailCode2,
+    v.ItemRow, v.ItemRow AS BaseItemRow, v.GoodCode, v.GoodName, g.CountUnit, v.Amount, v.SecondAmount, v.Fee, v.RowDesc, v.BatchNo, v.BatchYear,
+    v.CompAmount AS compeletedAmount
+FROM GoodRDBaseV v
+LEFT JOIN Good g ON g.GoodCode = v.GoodCode
+GO
+-- Change logs that frmGoodInOut and frmDocumentRecodring show through frmDataView: a header row per insert (Ins), update (Up) or delete (Del); the lines as they were written.
+CREATE TABLE Z_ArchGoodRecDlvH (
+    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    actionDate datetime NOT NULL DEFAULT GETDATE(),
+    UserCode int NULL,
+    hostName nvarchar(128) NULL,
+    appName nvarchar(128) NULL,
+    SAction nvarchar(3) NOT NULL,
+    RDType smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    InvCode smallint NOT NULL,
+    RDNo int NOT NULL,
+    StrDate nvarchar(10) NULL,
+    TypeNo smallint NULL,
+    Description nvarchar(500) NULL,
+    SerialNo nvarchar(50) NULL,
+    BaseTypeNo smallint NULL,
+    BaseYear nvarchar(4) NULL,
+    BaseNo int NULL,
+    DetailCode int NULL,
+    PrjDetCode int NULL,
+    RecDeliver nvarchar(100) NULL,
+    Driver nvarchar(100) NULL,
+    BarNo nvarchar(50) NULL,
+    Cost float NULL,
+    Distance int NULL,
+    Machine nvarchar(100) NULL,
+    Plak nvarchar(50) NULL,
+    InsertDate datetime NULL
+)
+GO
+CREATE TABLE Z_ArchGoodRecDlv (
+    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    actionDate datetime NOT NULL DEFAULT GETDATE(),
+    RDType smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    InvCode smallint NOT NULL,
+    RDNo int NOT NULL,
+    ItemRow int NULL,
+    GoodCode nvarchar(30) NULL,
+    Amount float NULL,
+    SecondAmount float NULL,
+    Price float NULL,
+    BaseTypeNo smallint NULL,
+    BaseYear nvarchar(4) NULL,
+    BaseNo int NULL
+)
+GO
+CREATE TABLE Z_ArchA_AccDocuments (
+    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    actionDate datetime NOT NULL DEFAULT GETDATE(),
+    userId nvarchar(50) NULL,
+    hostName nvarchar(128) NULL,
+    appName nvarchar(128) NULL,
+    SAction nvarchar(3) NOT NULL,
+    AutoFlag tinyint NULL,
+    DocStatus smallint NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    TempDocNo int NOT NULL,
+    AlDocNo int NULL,
+    TotalDocNo int NULL,
+    StrDocDate nvarchar(10) NULL,
+    InsertDate datetime NULL,
+    SystemCode smallint NULL,
+    UserCode int NULL,
+    DocOpCode int NULL,
+    DocDesc nvarchar(500) NULL
+)
+GO
+CREATE TRIGGER Z_trArchGoodRecDlvH ON GoodRecDlvH AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+    INSERT INTO Z_ArchGoodRecDlvH (UserCode, hostName, appName, SAction, RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate)
+    SELECT UserCode, HOST_NAME(), APP_NAME(), CASE WHEN EXISTS (SELECT 1 FROM deleted) THEN 'Up' ELSE 'Ins' END, RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate FROM inserted
+    INSERT INTO Z_ArchGoodRecDlvH (UserCode, hostName, appName, SAction, RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate)
+    SELECT UserCode, HOST_NAME(), APP_NAME(), 'Del', RDType, FinancYear, InvCode, RDNo, StrDate, TypeNo, Description, SerialNo, DetailCode, PrjDetCode, RecDeliver, Driver, BarNo, Cost, Distance, Machine, Plak, InsertDate FROM deleted WHERE NOT EXISTS (SELECT 1 FROM inserted)
+END
+GO
+CREATE TRIGGER Z_trArchGoodRecDlv ON GoodRecDlv AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+    INSERT INTO Z_ArchGoodRecDlv (RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, SecondAmount, Price, BaseTypeNo, BaseYear, BaseNo)
+    SELECT RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, SecondAmount, Price, BaseTypeNo, BaseYear, BaseNo FROM inserted
+END
+GO
+CREATE TRIGGER Z_trArchA_AccDocuments ON A_AccDocuments AFTER INSERT, UPDATE, DELETE
+AS
+BEGIN
+    INSERT INTO Z_ArchA_AccDocuments (userId, hostName, appName, SAction, AutoFlag, DocStatus, FinancYear, TempDocNo, AlDocNo, TotalDocNo, StrDocDate, InsertDate, SystemCode, UserCode, DocOpCode, DocDesc)
+    SELECT U.UserID, HOST_NAME(), APP_NAME(), CASE WHEN EXISTS (SELECT 1 FROM deleted) THEN 'Up' ELSE 'Ins' END, i.AutoFlag, i.DocStatus, i.FinancYear, i.TempDocNo, i.AlDocNo, i.TotalDocNo, i.strDocDate, i.InsertDate, i.SystemCode, i.UserCode, i.DocOpCode, i.DocDesc
+    FROM inserted i LEFT JOIN Z_Users U ON U.UserCode = i.UserCode
+    INSERT INTO Z_ArchA_AccDocuments (userId, hostName, appName, SAction, AutoFlag, DocStatus, FinancYear, TempDocNo, AlDocNo, TotalDocNo, StrDocDate, InsertDate, SystemCode, UserCode, DocOpCode, DocDesc)
+    SELECT U.UserID, HOST_NAME(), APP_NAME(), 'Del', d.AutoFlag, d.DocStatus, d.FinancYear, d.TempDocNo, d.AlDocNo, d.TotalDocNo, d.strDocDate, d.InsertDate, d.SystemCode, d.UserCode, d.DocOpCode, d.DocDesc
+    FROM deleted d LEFT JOIN Z_Users U ON U.UserCode = d.UserCode WHERE NOT EXISTS (SELECT 1 FROM inserted)
+END
 GO
