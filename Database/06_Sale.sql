@@ -300,7 +300,7 @@ CREATE TABLE I_UserTypeDetailClassAllow (
     PRIMARY KEY (SysCode, UserTypeCode, ClassCode)
 )
 GO
--- People of a customer company (013 frmCompanyPersonels) and the customer set they belong to (frmPersonelSets).
+-- People of a customer company (013 frmCompanyPersonels; Credit is its 0/1 flag) and the customer set they belong to (frmPersonelSets).
 IF OBJECT_ID('CompanyPersonels') IS NULL
 CREATE TABLE CompanyPersonels (
     PersonID int NOT NULL PRIMARY KEY,

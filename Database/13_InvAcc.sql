@@ -13,16 +13,6 @@ CREATE TABLE A_DetailGroupType (
     GIDDef int NULL
 )
 GO
--- Contact persons of a company (frmCompanyPersonels).
-CREATE TABLE CompanyPersonels (
-    PersonID int NOT NULL PRIMARY KEY,
-    CompanyCode int NULL,
-    LName nvarchar(100) NULL,
-    Position nvarchar(100) NULL,
-    Date nvarchar(10) NULL,
-    Credit bit NOT NULL DEFAULT 0
-)
-GO
 -- Captions of the category feature columns 1..15 (frmCategory, frmSearchCatSpecKalaha).
 CREATE TABLE GoodCatFeature (
     SpecDesc1 nvarchar(50) NULL, SpecDesc2 nvarchar(50) NULL, SpecDesc3 nvarchar(50) NULL, SpecDesc4 nvarchar(50) NULL, SpecDesc5 nvarchar(50) NULL,
