@@ -164,14 +164,17 @@ CREATE TABLE R_RPStatus (
 )
 GO
 CREATE TABLE ChequeSerials (
-    CheqGrp int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    CheqID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     DevID smallint NOT NULL,
     DetailCode2 int NOT NULL,
     CheqNo bigint NOT NULL,
     PCount int NOT NULL,
-    OpenDate int NULL,
-    CloseDate int NULL,
-    Active bit NOT NULL DEFAULT 1
+    CheqStatus bit NOT NULL DEFAULT 1,
+    BeginingAccount int NULL,
+    EndingAccount int NULL,
+    Price float NULL,
+    RepPath nvarchar(255) NULL,
+    PictureCheq image NULL
 )
 GO
 CREATE VIEW R_vwRPTypeDsc
