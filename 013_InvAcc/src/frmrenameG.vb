@@ -8,7 +8,7 @@ Partial Friend Class frmrenameG
     Inherits DevExpress.XtraEditors.XtraForm
     Public GroupId As Integer
     Private Sub exitbutton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles exitbutton.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub frmrenameG_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
@@ -35,6 +35,6 @@ Partial Friend Class frmrenameG
         ' combo's groupid value.
         tempstr = "UPDATE z_reportgroup set name= '" & Replace(Trim(newName.Text), "'", "''") & "' where groupid = " & Dsc2.SelectedValue
         Call ExecuteX(tempstr, False)
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class
