@@ -22,14 +22,18 @@ Public Class ReportTreeTests
         Next
     End Sub
 
-    ' The tree as the ribbon opens it, with the mouse pressed on the node of this key (what the menus act on).
-    Private Shared Function TreeAt(ByVal Key As String, Optional ByVal F As frmReports = Nothing) As frmReports
-        If F Is Nothing Then F = New frmReports : F.showForm()
+    ' The tree as the ribbon opens it, right-clicked on the node of this key: the menu of that kind of node opens (then closed here).
+    Private Shared Function TreeAt(ByVal Key As String, ByVal Menu As Func(Of frmReports, ContextMenuStrip)) As frmReports
+        Dim F As New frmReports
+        F.showForm()
         Dim N As TreeNode = F.reportTree.Nodes.Find(Key, True).Single
         N.EnsureVisible()
-        Members.Invoke(F.reportTree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, N.Bounds.X + 2, N.Bounds.Y + 2, 0))
+        Members.Invoke(F.reportTree, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + 2, 0))
+        Assert.True(Menu(F).Visible)
+        Menu(F).Close()
         Return F
     End Function
+    Private Shared ReadOnly GroupMenu As Func(Of frmReports, ContextMenuStrip) = Function(F) F.RTG_pop_deptree
 
     Private Shared Function Keys(ByVal N As TreeNode) As String()
         Return N.Nodes.Cast(Of TreeNode).Select(Function(C) C.Name).ToArray()
@@ -60,7 +64,7 @@ Public Class ReportTreeTests
         Ui.Run(Sub()
             Setup({{931, "NULL", "طراحي", 1}}, {{503931, 931}})
             SQLLib.ExecuteX("Delete From Z_ReportFieldName Where fieldName = N'systemId'")
-            Dim F As frmReports = TreeAt("N931 R503931")
+            Dim F As frmReports = TreeAt("N931 R503931", Function(T) T.RT_pop_reportTree)
             Try
                 F.RT_reportDesign.PerformClick()
                 Dim D As frmReportDesign = Application.OpenForms.OfType(Of frmReportDesign).Single
@@ -83,24 +87,28 @@ Public Class ReportTreeTests
         End Sub)
     End Sub
 
-    ' A new group goes under the group it was asked on, in the table and in the tree.
+    ' A new group goes under the group it was asked on, or to the top when asked on the root or with "on the main branch" ticked.
     <Fact>
-    Public Sub NewGroupGoesUnderTheChosenGroup()
+    Public Sub NewGroupGoesUnderTheChosenGroupOrToTheTop()
         Ui.Run(Sub()
             Setup({{932, "NULL", "والد", 1}})
-            SQLLib.ExecuteX("Delete From Z_ReportGroup Where name = N'گروه تازه'")
-            Dim F As frmReports = TreeAt("N932")
-            Try
-                Dialogs.Answering(Of frmNewgroup)(Sub() F.RTG_pop_new.PerformClick(), Sub(G)
-                                                                                       G.groupname.Text = "گروه تازه"
-                                                                                       G.okbutton.PerformClick()
-                                                                                   End Sub)
-                Dim T As DataTable = SQLLib.SelectX("Select groupId, parentId, systemId From Z_ReportGroup Where name = N'گروه تازه'")
-                Assert.Equal({932, 3}, {CInt(T.Rows(0)("parentId")), CInt(T.Rows(0)("systemId"))})
-                Assert.Equal({"N" & T.Rows(0)("groupId")}, Keys(F.reportTree.Nodes.Find("N932", True).Single))
-            Finally
-                F.Close()
-            End Try
+            For Each C In {Tuple.Create("root", False, "root", "NULL"), Tuple.Create("N932", False, "N932", "932"), Tuple.Create("N932", True, "root", "NULL")}
+                Dim Name As String = "گروه تازه " & C.Item1 & C.Item2
+                SQLLib.ExecuteX("Delete From Z_ReportGroup Where name = N'" & Name & "'")
+                Dim F As frmReports = TreeAt(C.Item1, GroupMenu)
+                Try
+                    Dialogs.Answering(Of frmNewgroup)(Sub() F.RTG_pop_new.PerformClick(), Sub(G)
+                                                                                           G.groupname.Text = Name
+                                                                                           G.Check1.Checked = C.Item2
+                                                                                           G.okbutton.PerformClick()
+                                                                                       End Sub)
+                    Dim T As DataTable = SQLLib.SelectX("Select groupId, IsNull(parentId, 'NULL'), systemId From Z_ReportGroup Where name = N'" & Name & "'")
+                    Assert.Equal({C.Item4, "3"}, {CStr(T.Rows(0)(1)), CStr(T.Rows(0)(2))})
+                    Assert.Equal(C.Item3, F.reportTree.Nodes.Find("N" & T.Rows(0)(0), True).Single.Parent.Name)
+                Finally
+                    F.Close()
+                End Try
+            Next
         End Sub)
     End Sub
 
@@ -109,7 +117,7 @@ Public Class ReportTreeTests
     Public Sub GroupTakesAReportAndMovesIntoAnotherGroup()
         Ui.Run(Sub()
             Setup({{933, "NULL", "مقصد", 1}, {934, "NULL", "مبدا", 2}}, {{503933, 0}})
-            Dim F As frmReports = TreeAt("N934")
+            Dim F As frmReports = TreeAt("N934", GroupMenu)
             Try
                 Dialogs.Answering(Of addform)(Sub() F.RTG_AddReport.PerformClick(), Sub(A)
                                                                                        A.cmbReport.SelectedValue = 503933
@@ -134,7 +142,7 @@ Public Class ReportTreeTests
     Public Sub RenameGivesTheGroupItsNewName()
         Ui.Run(Sub()
             Setup({{935, "NULL", "نام قديم", 1}})
-            Dim F As frmReports = TreeAt("N935")
+            Dim F As frmReports = TreeAt("N935", GroupMenu)
             Try
                 Dialogs.Answering(Of frmrenameG)(Sub() F.RTG_pop_Modify.PerformClick(), Sub(R)
                                                                                            R.newName.Text = "نام نو"
@@ -154,7 +162,7 @@ Public Class ReportTreeTests
         Ui.Run(Sub()
             Setup({{936, "NULL", "مرتب", 1}, {937, 936, "اول", 1}, {938, 936, "دوم", 2}}, {{503936, 936}, {503937, 936}})
             SQLLib.ExecuteX("Update Z_ReportInGroup Set ReportOrder = reportId - 503935 Where groupId = 936")
-            Dim F As frmReports = TreeAt("N936")
+            Dim F As frmReports = TreeAt("N936", GroupMenu)
             Try
                 Assert.Equal({"N937", "N938", "N936 R503936", "N936 R503937"}, Keys(F.reportTree.Nodes.Find("N936", True).Single))
                 F.sortGroup.PerformClick()
@@ -183,7 +191,8 @@ Public Class ReportTreeTests
             Finally
                 F.Close()
             End Try
-            F = TreeAt("N936")
+            F = New frmReports
+            F.showForm()
             Assert.Equal({"N938", "N937", "N936 R503937", "N936 R503936"}, Keys(F.reportTree.Nodes.Find("N936", True).Single))
             F.Close()
         End Sub)

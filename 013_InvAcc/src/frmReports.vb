@@ -167,7 +167,7 @@ L0:
             Err.Clear()
             If Err.Number = 0 Then
 
-                If InStr(1, CurNode.Name, "R", CompareMethod.Text) > 0 Then
+                If InStr(1, CurNode.Name, "R", CompareMethod.Binary) > 0 Then
                     ' Context menus appear only for developers. Other users get no menu on
                     ' right-click.
                     If JMPUB.Pub1.objConnect.DeveloperFlag = True Then
@@ -459,7 +459,7 @@ L0:
         ' A blank group name means no group was created, so the tree is left unchanged.
         If Not Trim(frmNewGroup.groupname.Text) = "" Then
 
-            addNewGroup(CurNode.Name, frmNewGroup.id, frmNewGroup.groupname.Text)
+            addNewGroup(If(frmNewGroup.Check1.Checked, "root", CurNode.Name), frmNewGroup.id, frmNewGroup.groupname.Text)
 
         End If
         frmNewGroup.Dispose()
