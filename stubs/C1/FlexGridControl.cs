@@ -785,7 +785,7 @@ namespace C1.Win.C1FlexGrid
                 {
                     var ve = new ValidateEditEventArgs(r, c); ValidateEdit?.Invoke(this, ve);
                     if (ve.Cancel) return false;
-                    var text = ed.Text;
+                    var text = ed.Text; if (ed is ComboBox ecb && ecb.SelectedIndex != ecb.FindStringExact(text)) ecb.SelectedIndex = ecb.FindStringExact(text);
                     if (!SetDataEdit(r, c, text)) return false;
                 }
                 editor = null; editRow = editCol = -1;
