@@ -58,7 +58,7 @@ Public Class ReportTreeTests
         Return Texts
     End Function
 
-    ' Design: the view's further column comes into the field grid, gets a caption, type and operator, and is saved as a filter.
+    ' Design: the view's further column comes into the field grid, gets a caption, type and operator in the grid's editors, and is saved as a filter.
     <Fact>
     Public Sub DesignAddsAViewColumnAsAFilterField()
         Ui.Run(Sub()
@@ -72,10 +72,11 @@ Public Class ReportTreeTests
                 D.cmdFieldRet.PerformClick()
                 Assert.Equal({"reportId", "systemId"}, {D.fgList.TextMatrix(1, 2), D.fgList.TextMatrix(2, 2)})
                 D.fgList.TextMatrix(2, 1) = True
-                D.fgList.TextMatrix(2, 3) = "سيستم"
-                Members.Invoke(D, "fgList_AfterEdit", D.fgList, New C1.Win.C1FlexGrid.RowColEventArgs(2, 3))
-                D.fgList.TextMatrix(2, 4) = "عددی" : D.fgList.TextMatrix(2, 14) = 1
-                D.fgList.TextMatrix(2, 9) = "مساوی" : D.fgList.TextMatrix(2, 12) = 1
+                For Each E In {Tuple.Create(3, "سيستم"), Tuple.Create(4, "عددی"), Tuple.Create(9, "مساوی")}
+                    D.fgList.StartEditing(2, E.Item1)
+                    D.fgList.Editor.Text = E.Item2
+                    D.fgList.FinishEditing(False)
+                Next
                 Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, SayingYes(Sub() D.cmdSave.PerformClick()))
                 Dim T As DataTable = SQLLib.SelectX("Select fieldName, persianName, typeId, defaultOperatorId, fieldClass From Z_ReportField Where reportId = 503931 Order By sequence")
                 Assert.Equal({"reportId|شماره گزارش|1|1|1", "systemId|سيستم|1|1|1"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Join("|", R.ItemArray)).ToArray())
