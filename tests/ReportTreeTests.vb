@@ -138,7 +138,7 @@ Public Class ReportTreeTests
         End Sub)
     End Sub
 
-    ' Rename starts from the group's name, writes the new one and the node shows it.
+    ' Rename writes the group's new name and its node shows it.
     <Fact>
     Public Sub RenameGivesTheGroupItsNewName()
         Ui.Run(Sub()
