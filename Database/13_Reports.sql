@@ -365,3 +365,10 @@ GO
 -- The year before, so the active-year choice (frmFinancYearSelect) has two years to offer.
 INSERT INTO A_FinancYearInf (FinancYear, StartDate, EndDate, FinancRow, closeFlag) SELECT N'1404', 19725, 20089, 1404, 0 WHERE NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = N'1404')
 GO
+-- Reports 012_Mali opens by number (trial balances, ledger books, voucher filter).
+
+-- (end of Mali reports)
+
+-- Reports 008_Buy and 006_Sale open by number.
+
+-- (end of Buy and Sale reports)
