@@ -370,5 +370,59 @@ GO
 -- (end of Mali reports)
 
 -- Reports 008_Buy and 006_Sale open by number.
-
+-- 597001: filter of the sales circulars (frmCircular); the caller reads the ids of its own kind (Aid count award, ARid
+-- rial award, CAid credit days) from the returned SELECT, so the other kinds' ids are 0 (no circular has id 0).
+CREATE VIEW GoodCircularV
+AS
+SELECT 1 AS CircularKind, H.AId AS Aid, 0 AS ARid, 0 AS CAid, H.InDate, H.FromDate, H.ToDate, H.InvClass, H.Aref, D.GoodCode, G.GoodName, D.gcount, D.gaward
+FROM GoodAwardH H JOIN GoodAward D ON D.AId = H.AId LEFT JOIN Good G ON G.GoodCode = D.GoodCode
+UNION ALL
+SELECT 2, 0, H.AId, 0, H.InDate, H.FromDate, H.ToDate, H.InvClass, H.Aref, D.GoodCode, G.GoodName, D.gcount, D.gaward
+FROM GoodAwardRH H JOIN GoodAwardR D ON D.AId = H.AId LEFT JOIN Good G ON G.GoodCode = D.GoodCode
+UNION ALL
+SELECT 3, 0, 0, H.AId, H.InDate, H.FromDate, H.ToDate, H.InvClass, H.Aref, D.GoodCode, G.GoodName, D.gcount, D.gaward
+FROM GoodCreditH H JOIN GoodCredit D ON D.AId = H.AId LEFT JOIN Good G ON G.GoodCode = D.GoodCode
+GO
+-- 970007: the goods distribution sheet (Sale frmDist): the goods of the distributed sale invoices (FactDeliveries),
+-- DistDate the day number (as DtoN) of the distribution date.
+CREATE VIEW Sal_vuDistSheet
+AS
+SELECT FD.FinancYear, F.InvCode, DATEDIFF(day, '1971-03-20', FD.StrDate) AS DistDate, FD.Sender, FD.receiver, FD.idFact AS FactNo,
+       D1.DetailAccDesc AS CustomerName, I.GoodCode, G.GoodName, G.CountUnit, I.Amount, I.FactRowId, FD.STATUS AS Status
+FROM FactDeliveries FD
+JOIN Fact F ON F.TypeNo = FD.TypeNo AND F.FinancYear = FD.FinancYear AND F.FactNo = FD.idFact
+JOIN FactItem1 I ON I.TypeNo = F.TypeNo AND I.FinancYear = F.FinancYear AND I.FactNo = F.FactNo
+LEFT JOIN Good G ON G.GoodCode = I.GoodCode
+LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = F.DetailCode1
+WHERE FD.TypeNo = 12
+GO
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (597001, N'تعيين محدوده بخشنامه هاي فروش', NULL, '------', 'GoodCircularV', 2, 1, 0, 0, N'فیلتر بخشنامه هاي جايزه و فرجه')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (970007, N'برگه توزيع كالا', NULL, '\..\Indiv\', 'Sal_vuDistSheet', 0, 1, 0, 0, N'كالاهاي فاكتورهاي توزيع شده')
+GO
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 1, 'InDate', N'تاريخ بخشنامه', 4, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 2, 'FromDate', N'تاريخ شروع', 4, 5, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 3, 'ToDate', N'تاريخ پايان', 4, 6, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 4, 'InvClass', N'گروه شعب', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 5, 'Aref', N'عطف', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 6, 'GoodCode', N'كد كالا', 2, 1, 1, 4)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (597001, 7, 'GoodName', N'نام كالا', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 1, 'FinancYear', N'سال مالي', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 2, 'InvCode', N'كد انبار', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 3, 'DistDate', N'تاريخ توزيع', 4, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 4, 'Sender', N'تحويل دهنده', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 5, 'receiver', N'تحويل گيرنده', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType, orderNo, orderType) VALUES (970007, 6, 'FactNo', N'شماره فاكتور', 1, 7, 1, NULL, 1, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 7, 'CustomerName', N'مشتري', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType, orderNo, orderType) VALUES (970007, 8, 'GoodCode', N'كد كالا', 2, 1, 1, 4, 2, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 9, 'GoodName', N'نام كالا', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 10, 'CountUnit', N'واحد', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (970007, 11, 'Amount', N'مقدار', 1, 5, 1, NULL)
+GO
+INSERT INTO Z_ReportFieldName (fieldName, persianName, typeId, translated)
+SELECT fieldName, MIN(persianName), MIN(typeId), 1 FROM Z_ReportField F WHERE reportId IN (597001, 970007)
+AND NOT EXISTS (SELECT 1 FROM Z_ReportFieldName N WHERE N.fieldName = F.fieldName) GROUP BY fieldName
+INSERT INTO z_operation (reportId, OpCode) VALUES (970007, 9970007)
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (1, 9970007, N'برگه توزيع كالا')
+INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9970007, 1, 1, 1)
+GO
 -- (end of Buy and Sale reports)

@@ -2,3 +2,4 @@
 Imports System.Reflection
 <Assembly: AssemblyTitle("Buy")>
 <Assembly: AssemblyProduct("Buy")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("Tests")>
