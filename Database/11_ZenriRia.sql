@@ -135,7 +135,10 @@ GO
 CREATE TABLE GoodCreditH (
     AId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     FromDate int NOT NULL,
-    ToDate int NOT NULL
+    ToDate int NOT NULL,
+    InDate int NULL,
+    InvClass smallint NULL,
+    Aref nvarchar(100) NULL
 )
 GO
 CREATE TABLE GoodCredit (
@@ -143,20 +146,24 @@ CREATE TABLE GoodCredit (
     AId int NOT NULL,
     GoodCode nvarchar(20) NOT NULL,
     gaward int NULL,
-    saward int NULL
+    saward int NULL,
+    gcount float NULL
 )
 GO
 CREATE TABLE BGoodCreditH (
     AId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     FromDate int NOT NULL,
-    ToDate int NOT NULL
+    ToDate int NOT NULL,
+    InDate int NULL,
+    Aref nvarchar(100) NULL
 )
 GO
 CREATE TABLE BGoodCredit (
     Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     AId int NOT NULL,
     GoodCode nvarchar(20) NOT NULL,
-    gaward int NULL
+    gaward int NULL,
+    gcount float NULL
 )
 GO
 -- Cancels an active ban (StatusID 1 -> 2) or brings a cancelled one back (2 -> 1); a ban is not brought back over another active ban of the same good and party.

@@ -164,17 +164,8 @@ BEGIN
     DROP TABLE #CodeTables
 END
 GO
--- For 002_Asset and 008_Buy, on tables that 11_ZenriRia.sql and 13_Reports.sql make (they run after 02 and 08):
--- asset names are goods of the categories of class 4; circular headers keep their date, branch class and reference, credit lines their count.
+-- For 002_Asset, on a table that 13_Reports.sql makes (it runs after 02): asset names are goods of the categories of class 4.
 IF COL_LENGTH('GoodCategory', 'CatclassCode') IS NULL ALTER TABLE GoodCategory ADD CatclassCode smallint NULL
-GO
-IF COL_LENGTH('GoodCreditH', 'Aref') IS NULL ALTER TABLE GoodCreditH ADD InDate int NULL, InvClass smallint NULL, Aref nvarchar(100) NULL
-GO
-IF COL_LENGTH('BGoodCreditH', 'Aref') IS NULL ALTER TABLE BGoodCreditH ADD InDate int NULL, Aref nvarchar(100) NULL
-GO
-IF COL_LENGTH('GoodCredit', 'gcount') IS NULL ALTER TABLE GoodCredit ADD gcount float NULL
-GO
-IF COL_LENGTH('BGoodCredit', 'gcount') IS NULL ALTER TABLE BGoodCredit ADD gcount float NULL
 GO
 -- frmConfig shows every system constant: the company row starts with zeros and empty texts where it has none (the display times and tablet key are saved as numbers).
 UPDATE Z_Config SET TaxAst = ISNULL(TaxAst, 0), MaxSaleAward = ISNULL(MaxSaleAward, 0), MaxCreditCheq = ISNULL(MaxCreditCheq, 0), ShareDays = ISNULL(ShareDays, 0),
