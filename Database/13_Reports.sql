@@ -366,7 +366,110 @@ GO
 INSERT INTO A_FinancYearInf (FinancYear, StartDate, EndDate, FinancRow, closeFlag) SELECT N'1404', 19725, 20089, 1404, 0 WHERE NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = N'1404')
 GO
 -- Reports 012_Mali opens by number (trial balances, ledger books, voucher filter).
-
+-- Trial balance of one level (@Level 1 general, 2 subsidiary, 3 detail, 4 cost centre; reports 520004/6/8/10): debit and credit sums of the
+-- lines in the date and voucher-number ranges, and their remains. @DocType -1 takes every voucher, 0 the permanent ones; NULL bounds are open.
+CREATE FUNCTION dbo.A_fnRepBalance (@Level int, @FDate int, @TDate int, @DocType int, @FTotAccCode int, @TTotAccCode int, @FAstAcc int, @TAstAcc int,
+    @FDetailCode int, @ToDetailCode int, @FCostCenter int, @ToCostCenter int, @Num1 int, @Num2 int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT B.AccCode, B.AccDesc, B.DebtPrice, B.CredPrice,
+    CASE WHEN B.DebtPrice > B.CredPrice THEN B.DebtPrice - B.CredPrice ELSE 0 END AS RemainDebt,
+    CASE WHEN B.CredPrice > B.DebtPrice THEN B.CredPrice - B.DebtPrice ELSE 0 END AS RemainCred
+FROM (SELECT CASE @Level WHEN 1 THEN V.TotalAccCode WHEN 2 THEN V.AstAccCode WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END AS AccCode,
+        CASE @Level WHEN 1 THEN T.TotalAccDesc WHEN 2 THEN A.AstAccDesc WHEN 3 THEN D1.DetailAccDesc ELSE D2.DetailAccDesc END AS AccDesc,
+        SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice
+    FROM A_vwAccItems V LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = V.TotalAccCode LEFT JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
+        LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = V.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = V.DetailAccCode2
+    WHERE V.DocDate BETWEEN ISNULL(@FDate, 0) AND ISNULL(@TDate, 2147483647) AND (ISNULL(@DocType, -1) = -1 OR V.AlDocNo > 0)
+        AND V.TempDocNo BETWEEN ISNULL(@Num1, 0) AND ISNULL(@Num2, 2147483647)
+        AND V.TotalAccCode BETWEEN ISNULL(@FTotAccCode, 0) AND ISNULL(@TTotAccCode, 2147483647) AND V.AstAccCode BETWEEN ISNULL(@FAstAcc, 0) AND ISNULL(@TAstAcc, 2147483647)
+        AND ISNULL(V.DetailAccCode, 0) BETWEEN ISNULL(@FDetailCode, 0) AND ISNULL(@ToDetailCode, 2147483647)
+        AND ISNULL(V.DetailAccCode2, 0) BETWEEN ISNULL(@FCostCenter, 0) AND ISNULL(@ToCostCenter, 2147483647)
+        AND (@Level < 3 OR ISNULL(CASE @Level WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END, 0) > 0)
+    GROUP BY CASE @Level WHEN 1 THEN V.TotalAccCode WHEN 2 THEN V.AstAccCode WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END,
+        CASE @Level WHEN 1 THEN T.TotalAccDesc WHEN 2 THEN A.AstAccDesc WHEN 3 THEN D1.DetailAccDesc ELSE D2.DetailAccDesc END) B
+)
+GO
+-- Ledger books (520014 general, 520013 subsidiary, 520025 detail): the voucher lines in the ranges, as the balance function takes them.
+CREATE FUNCTION dbo.A_fnRepLedger (@FinancYear nvarchar(4), @Date1 int, @Date2 int, @DocType int, @TotCode1 int, @TotCode2 int, @AstCode1 int, @AstCode2 int,
+    @DetCode1 int, @DetCode2 int, @FCostCenter int, @ToCostCenter int, @num1 int, @num2 int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT V.FinancYear, V.TempDocNo, V.AlDocNo, V.DocDate, D.strDocDate, V.TotalAccCode, T.TotalAccDesc, V.AstAccCode, A.AstAccDesc,
+    V.DetailAccCode, D1.DetailAccDesc, V.DetailAccCode2, V.ArticleDesc, V.DebtPrice, V.CredPrice
+FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear AND D.TempDocNo = V.TempDocNo
+    LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = V.TotalAccCode LEFT JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
+    LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = V.DetailAccCode
+WHERE (@FinancYear IS NULL OR V.FinancYear = @FinancYear) AND V.DocDate BETWEEN ISNULL(@Date1, 0) AND ISNULL(@Date2, 2147483647)
+    AND (ISNULL(@DocType, -1) = -1 OR V.AlDocNo > 0) AND V.TempDocNo BETWEEN ISNULL(@num1, 0) AND ISNULL(@num2, 2147483647)
+    AND V.TotalAccCode BETWEEN ISNULL(@TotCode1, 0) AND ISNULL(@TotCode2, 2147483647) AND V.AstAccCode BETWEEN ISNULL(@AstCode1, 0) AND ISNULL(@AstCode2, 2147483647)
+    AND ISNULL(V.DetailAccCode, 0) BETWEEN ISNULL(@DetCode1, 0) AND ISNULL(@DetCode2, 2147483647)
+    AND ISNULL(V.DetailAccCode2, 0) BETWEEN ISNULL(@FCostCenter, 0) AND ISNULL(@ToCostCenter, 2147483647)
+)
+GO
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520004, N'تراز كل', N'AR520004.rpt', '\A\', 'dbo.A_fnRepBalance', 2, 2, 0, 0, N'تراز حسابهاي كل')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520006, N'تراز معين', N'AR520006.rpt', '\A\', 'dbo.A_fnRepBalance', 2, 2, 0, 0, N'تراز حسابهاي معين')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520008, N'تراز تفصيل', N'AR520008.rpt', '\A\', 'dbo.A_fnRepBalance', 2, 2, 0, 0, N'تراز حسابهاي تفصيل')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520010, N'تراز مركز فعاليت', N'AR520010.rpt', '\A\', 'dbo.A_fnRepBalance', 2, 2, 0, 0, N'تراز مراكز فعاليت')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520013, N'دفتر معين', N'AR520013.rpt', '\A\', 'dbo.A_fnRepLedger', 2, 2, 0, 0, N'گردش حسابهاي معين')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520014, N'دفتر كل', N'AR520014.rpt', '\A\', 'dbo.A_fnRepLedger', 2, 2, 0, 0, N'گردش حسابهاي كل')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (520025, N'دفتر تفصيل', N'AR520025.rpt', '\A\', 'dbo.A_fnRepLedger', 2, 2, 0, 0, N'گردش حسابهاي تفصيل')
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (311, N'فيلتر سندها', NULL, '------', 'A_vwAccDocuments', 2, 1, 0, 0, N'محدوده مرور اسناد حسابداري')
+GO
+-- The parameters in the functions' order; @Level is fixed per report. AccCode / DocDate, TempDocNo order the rows.
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultValue, defaultOperatorId, fieldClass, searchFieldType, FixeDefault) VALUES (520004, 1, '@Level', N'سطح تراز', 1, '1', 1, 2, NULL, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 2, '@FDate', N'از تاريخ', 4, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 3, '@TDate', N'تا تاريخ', 4, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 4, '@DocType', N'نوع سند (-1 همه، 0 دائم)', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 5, '@FTotAccCode', N'از حساب كل', 1, 1, 2, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 6, '@TTotAccCode', N'تا حساب كل', 1, 1, 2, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 7, '@FAstAcc', N'از حساب معين', 1, 1, 2, 2)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 8, '@TAstAcc', N'تا حساب معين', 1, 1, 2, 2)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 9, '@FDetailCode', N'از تفصيل', 1, 1, 2, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 10, '@ToDetailCode', N'تا تفصيل', 1, 1, 2, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 11, '@FCostCenter', N'از مركز فعاليت', 1, 1, 2, 11)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 12, '@ToCostCenter', N'تا مركز فعاليت', 1, 1, 2, 11)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 13, '@Num1', N'از شماره سند', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520004, 14, '@Num2', N'تا شماره سند', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, orderNo, orderType) VALUES (520004, 15, 'AccCode', N'كد حساب', 1, 1, 1, 1, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass) VALUES (520004, 16, 'AccDesc', N'شرح حساب', 2, 8, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 1, '@FinancYear', N'سال مالي', 2, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 2, '@Date1', N'از تاريخ', 4, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 3, '@Date2', N'تا تاريخ', 4, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 4, '@DocType', N'نوع سند (-1 همه، 0 دائم)', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 5, '@TotCode1', N'از حساب كل', 1, 1, 2, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 6, '@TotCode2', N'تا حساب كل', 1, 1, 2, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 7, '@AstCode1', N'از حساب معين', 1, 1, 2, 2)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 8, '@AstCode2', N'تا حساب معين', 1, 1, 2, 2)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 9, '@DetCode1', N'از تفصيل', 1, 1, 2, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 10, '@DetCode2', N'تا تفصيل', 1, 1, 2, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 11, '@FCostCenter', N'از مركز فعاليت', 1, 1, 2, 11)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 12, '@ToCostCenter', N'تا مركز فعاليت', 1, 1, 2, 11)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 13, '@num1', N'از شماره سند', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (520014, 14, '@num2', N'تا شماره سند', 1, 1, 2, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, orderNo, orderType) VALUES (520014, 15, 'DocDate', N'تاريخ', 4, 7, 1, 1, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, orderNo, orderType) VALUES (520014, 16, 'TempDocNo', N'شماره سند', 1, 7, 1, 2, 1)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass) VALUES (520014, 17, 'ArticleDesc', N'شرح آرتيكل', 2, 8, 1)
+GO
+-- The other balance levels and ledger books take the same fields.
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultValue, defaultOperatorId, fieldClass, searchFieldType, FixeDefault, orderNo, orderType)
+SELECT R.id, F.sequence, F.fieldName, F.persianName, F.typeId, CASE WHEN F.fieldName = '@Level' THEN R.lvl END, F.defaultOperatorId, F.fieldClass, F.searchFieldType, F.FixeDefault, F.orderNo, F.orderType
+FROM Z_ReportField F JOIN (SELECT 520006 AS id, '2' AS lvl, 520004 AS src UNION ALL SELECT 520008, '3', 520004 UNION ALL SELECT 520010, '4', 520004
+    UNION ALL SELECT 520013, NULL, 520014 UNION ALL SELECT 520025, NULL, 520014) R ON R.src = F.reportId
+GO
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 1, 'FinancYear', N'سال مالي', 2, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 2, 'TempDocNo', N'شماره سند', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 3, 'AlDocNo', N'شماره دائم', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 4, 'DocDate', N'تاريخ', 4, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 5, 'DocDesc', N'شرح سند', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 6, 'AstAccCode', N'كد معين', 1, 1, 1, 2)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 7, 'DetailAccCode', N'كد تفصيل', 1, 1, 1, 3)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 8, 'ArticleDesc', N'شرح آرتيكل', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 9, 'DebtPrice', N'مبلغ بدهكار', 1, 5, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 10, 'CredPrice', N'مبلغ بستانكار', 1, 5, 1, NULL)
+GO
 -- (end of Mali reports)
 
 -- Reports 008_Buy and 006_Sale open by number.
