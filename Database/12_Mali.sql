@@ -134,7 +134,7 @@ FROM A_AccDocItems I INNER JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear 
     INNER JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode
 GO
 -- The four trial-balance levels (general, subsidiary, detail, cost centre) over one set of filters.
--- @DocType 1 keeps permanent vouchers only; -1 for @SystemID or @OpCode means all; @Parent (when not NULL) keeps the lines of one account
+-- @DocType -1 takes every voucher, any other the permanent ones only; -1 for @SystemID or @OpCode means all; @Parent (when not NULL) keeps the lines of one account
 -- of the level above (the general account for the subsidiary level, the subsidiary account for the detail level).
 CREATE PROCEDURE A_spBalance @Level int, @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int,
     @FromCost int, @ToCost int, @FromDetail int, @ToDetail int, @ArticleDesc nvarchar(200), @SystemID int, @OpCode int, @Parent int
@@ -148,7 +148,7 @@ FROM (SELECT CASE @Level WHEN 1 THEN V.TotalAccCode WHEN 2 THEN V.AstAccCode WHE
         SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice
     FROM A_vwAccItems V LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = V.TotalAccCode LEFT JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
         LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = V.DetailAccCode LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = V.DetailAccCode2
-    WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType <> 1 OR V.AlDocNo > 0)
+    WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @FDate AND @TDate AND (@DocType = -1 OR V.AlDocNo > 0)
         AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
         AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
         AND (@Level < 3 OR ISNULL(CASE @Level WHEN 3 THEN V.DetailAccCode ELSE V.DetailAccCode2 END, 0) > 0)
@@ -273,14 +273,21 @@ GO
 -- Ledger lines (frmAccObservView) for a date range and account ranges; @Update -1 takes every voucher (DocNo the temporary number),
 -- 0 the permanent ones only (DocNo the permanent number), as the voucher form looks them up.
 -- @Level (1 general .. 4 cost centre) names the book; the ranges already hold it to its accounts.
-CREATE PROCEDURE AF15_P1 @SDate int, @EDate int, @Update int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int, @FromCost int, @ToCost int,
-    @FromDetail int, @ToDetail int, @DetailDesc nvarchar(200), @SystemID int, @OpCode int, @FirstDoc int, @EndDoc int, @SodZian int, @Remain int,
-    @ArticleDesc nvarchar(200), @Level int
+-- Mali's general ledger (frmObvTotAllDoc) sends (general account, year, from date, to date, doc type, from cost centre, to cost centre).
+CREATE PROCEDURE AF15_P1 @SDate int, @EDate int, @Update int, @FromTotal int, @ToTotal int, @FromAst int, @ToAst int, @FromCost int = NULL, @ToCost int = NULL,
+    @FromDetail int = 0, @ToDetail int = 2147483647, @DetailDesc nvarchar(200) = '', @SystemID int = -1, @OpCode int = -1, @FirstDoc int = 0, @EndDoc int = 0,
+    @SodZian int = 0, @Remain int = 0, @ArticleDesc nvarchar(200) = '', @Level int = 1
 AS
+DECLARE @Acc int, @Y nvarchar(4)
+IF @FromCost IS NULL
+BEGIN
+    SELECT @Acc = @SDate, @Y = @EDate, @SDate = @Update, @EDate = @FromTotal, @Update = @ToTotal, @FromCost = ISNULL(@FromAst, 0), @ToCost = ISNULL(@ToAst, 2147483647)
+    SELECT @FromTotal = @Acc, @ToTotal = @Acc, @FromAst = 0, @ToAst = 2147483647
+END
 SELECT V.FinancYear, V.TempDocNo, CASE WHEN @Update = -1 THEN V.TempDocNo ELSE V.AlDocNo END AS DocNo, D.strDocDate AS StrDocDate, V.DocDate,
     V.TotalAccCode, V.AstAccCode, V.DetailAccCode, V.DetailAccCode2, V.ArticleDesc, V.DebtPrice, V.CredPrice
 FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear AND D.TempDocNo = V.TempDocNo
-WHERE V.DocDate BETWEEN @SDate AND @EDate AND (@Update = -1 OR V.AlDocNo > 0)
+WHERE V.DocDate BETWEEN @SDate AND @EDate AND (@Update = -1 OR V.AlDocNo > 0) AND (@Y IS NULL OR V.FinancYear = @Y)
     AND V.TotalAccCode BETWEEN @FromTotal AND @ToTotal AND V.AstAccCode BETWEEN @FromAst AND @ToAst
     AND ISNULL(V.DetailAccCode2, 0) BETWEEN @FromCost AND @ToCost AND ISNULL(V.DetailAccCode, 0) BETWEEN @FromDetail AND @ToDetail
     AND (@ArticleDesc = '' OR V.ArticleDesc LIKE '%' + @ArticleDesc + '%') AND (@SystemID = -1 OR V.SystemCode = @SystemID) AND (@OpCode = -1 OR V.DocOpCode = @OpCode)

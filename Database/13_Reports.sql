@@ -470,6 +470,21 @@ INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, d
 INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 9, 'DebtPrice', N'مبلغ بدهكار', 1, 5, 1, NULL)
 INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 10, 'CredPrice', N'مبلغ بستانكار', 1, 5, 1, NULL)
 GO
+-- Subsidiary ledger (frmObsrvIntAsstant) and detail ledger (frmObsrvIntDetail, @StrSDate is the start date as text): the account's lines
+-- in date and voucher order; DocNo is the temporary number with @DocType -1, else the permanent one.
+CREATE PROCEDURE A_BalAst @AstAccCode int, @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromCost int = NULL, @ToCost int = NULL
+AS
+SELECT CASE WHEN @DocType = -1 THEN L.TempDocNo ELSE L.AlDocNo END AS DocNo, L.strDocDate AS StrDocDate, L.DetailAccCode, L.DetailAccDesc, L.ArticleDesc, L.DebtPrice, L.CredPrice
+FROM dbo.A_fnRepLedger(@FinancYear, @FDate, @TDate, @DocType, NULL, NULL, @AstAccCode, @AstAccCode, NULL, NULL, @FromCost, @ToCost, NULL, NULL) L
+ORDER BY L.DocDate, L.TempDocNo
+GO
+CREATE PROCEDURE AF18_P1 @AstAccCode int, @DetailAccCode int, @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @StrSDate nvarchar(10) = NULL,
+    @FromCost int = NULL, @ToCost int = NULL
+AS
+SELECT CASE WHEN @DocType = -1 THEN L.TempDocNo ELSE L.AlDocNo END AS DocNo, L.strDocDate AS StrDocDate, L.ArticleDesc, L.DebtPrice, L.CredPrice
+FROM dbo.A_fnRepLedger(@FinancYear, @FDate, @TDate, @DocType, NULL, NULL, @AstAccCode, @AstAccCode, @DetailAccCode, @DetailAccCode, @FromCost, @ToCost, NULL, NULL) L
+ORDER BY L.DocDate, L.TempDocNo
+GO
 -- (end of Mali reports)
 
 -- Reports 008_Buy and 006_Sale open by number.

@@ -306,17 +306,18 @@ L1:
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub cmdMoveFilter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cmdMoveFilter_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMoveFilter.Click
         ' The field is cleared first so a value left from an earlier filter isn't taken as this
         ' result.
         Dsc_Srch.fvpDesc = ""
 
         Dim frmReportGenerator As New InvAcc.frmReportGenerator
         frmReportGenerator.callerForm = Me
-        frmReportGenerator.outcall(311, True, "فيلتر سندها", Nothing, "", True, "", False)
+        frmReportGenerator.outcall(311, True, "فيلتر سندها", Nothing, "", True, "", True)
         If Dsc_Srch.fvpDesc = "" Then
             Exit Sub
         End If
+        strMoveFilter = Dsc_Srch.fvpDesc : FirstLast = True
 
     End Sub
 

@@ -29,7 +29,7 @@ Friend Class frmAstOverView
 
         ' The same account code is given as both the lower and upper limit, so the report covers
         ' only this general account.
-        frmReportGenerator.outcall(520006, True, "گزارش تراز معین", Me, "@@Fdate = " & DateConvert.DtoN(SDocDate.Text) & "And @@TDate = " & DateConvert.DtoN(EDocDate.Text) & "And @@FTotAccCode = " & TotAccCode.Text & "And @@TTotAccCode = " & TotAccCode.Text & " and @@DocType = " & Pub1.SendReportGenerator_DocType, True, "", False)
+        frmReportGenerator.outcall(520006, True, "گزارش تراز معین", Me, "@@Fdate = " & DateConvert.DtoN(SDocDate.Text) & " And @@TDate = " & DateConvert.DtoN(EDocDate.Text) & " And @@FTotAccCode = " & TotAccCode.Text & " And @@TTotAccCode = " & TotAccCode.Text & " and @@DocType = " & Pub1.SendReportGenerator_DocType, True, "", False)
         frmReportGenerator.RunRep()
     End Sub
 

@@ -2,3 +2,4 @@
 Imports System.Reflection
 <Assembly: AssemblyTitle("Mali")>
 <Assembly: AssemblyProduct("Mali")>
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("Tests")>
