@@ -123,7 +123,7 @@ Partial Friend Class frmAccDocuments
     Dim ListAfterColEdit As Boolean
     Public FirstLast As Boolean
 
-    Dim adcdoc As BindingSource
+    Dim adcdoc As New BindingSource
 
 
     Dim m_ArticleDesc As String

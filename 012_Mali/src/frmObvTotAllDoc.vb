@@ -151,7 +151,7 @@ Friend Class frmObvTotAllDoc
             AccDesc.Text = ""
             Exit Sub
         End If
-        AccCode.Text = Format(AccCode.Text, "00")
+        AccCode.Text = Format(Val(AccCode.Text), "00")
         AccDesc.Text = TotalAccIdent.Item(0).Item("TotalAccDesc")
         '------------------------------------------------------------------
         If SDocDate.Text = "____/__/__" Then
@@ -241,7 +241,7 @@ Friend Class frmObvTotAllDoc
         Next
         adcTotalPageSource.DataSource = RsA
         AllTotalPageGrid.DataSource = adcTotalPageSource
-        j = 14
+        j = 4
         SetState(j)
         AllTotalPageGrid.Focus()
     End Sub
@@ -345,6 +345,7 @@ Friend Class frmObvTotAllDoc
             EDocDate.Enabled = True
             ' When the form is opened directly, -1 is sent as the document type.
             DocType = -1
+            txtFcost.Text = "0" : txtTcost.Text = "99999999"
         End If
 
         Rand = 0
