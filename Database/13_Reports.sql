@@ -470,6 +470,10 @@ INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, d
 INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 9, 'DebtPrice', N'مبلغ بدهكار', 1, 5, 1, NULL)
 INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (311, 10, 'CredPrice', N'مبلغ بستانكار', 1, 5, 1, NULL)
 GO
+INSERT INTO Z_ReportFieldName (fieldName, persianName, typeId, translated)
+SELECT fieldName, MIN(persianName), MIN(typeId), 1 FROM Z_ReportField
+WHERE reportId IN (311, 520004, 520014) AND fieldName NOT LIKE '@%' AND fieldName NOT IN (SELECT fieldName FROM Z_ReportFieldName) GROUP BY fieldName
+GO
 -- Subsidiary ledger (frmObsrvIntAsstant) and detail ledger (frmObsrvIntDetail, @StrSDate is the start date as text): the account's lines
 -- in date and voucher order; DocNo is the temporary number with @DocType -1, else the permanent one.
 CREATE PROCEDURE A_BalAst @AstAccCode int, @FinancYear nvarchar(4), @FDate int, @TDate int, @DocType int, @FromCost int = NULL, @ToCost int = NULL
