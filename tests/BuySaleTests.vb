@@ -46,13 +46,13 @@ Public Class BuySaleTests
     Public Sub DistributionSheetShowsTheGoodsOfTheSendersInvoices()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   For Each N As Integer In {9101, 9102}
+                   For Each N As Integer In {9201, 9202}
                        SQLLib.ExecuteX("Delete From FactDeliveries Where TypeNo = 12 And idFact = " & N & " Delete From FactItem1 Where TypeNo = 12 And FactNo = " & N & " Delete From Fact Where TypeNo = 12 And FactNo = " & N &
                                        " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode) Values (12, N'1405', " & N & ", 20360, N'1405/09/24', 1001, 1)" &
                                        " Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount) Values (12, N'1405', " & N & ", 1, N'1001', 5)" &
-                                       " Insert Into FactDeliveries (TypeNo, FinancYear, idFact, STATUS, StrDate, Sender, receiver) Values (12, N'1405', " & N & ", 1, GETDATE(), N'" & If(N = 9101, "راننده الف", "راننده ب") & "', N'مشتري')")
+                                       " Insert Into FactDeliveries (TypeNo, FinancYear, idFact, STATUS, StrDate, Sender, receiver) Values (12, N'1405', " & N & ", 1, GETDATE(), N'" & If(N = 9201, "راننده الف", "راننده ب") & "', N'مشتري')")
                    Next
-                   SQLLib.ExecuteX("Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount) Values (12, N'1405', 9101, 2, N'1002', 7)")
+                   SQLLib.ExecuteX("Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount) Values (12, N'1405', 9201, 2, N'1002', 7)")
                End Sub)
         MainTests.FromRibbon("فروش", "توزیع کالا",
                              Sub(F)
@@ -64,7 +64,7 @@ Public Class BuySaleTests
                                      Dim V = Application.OpenForms.OfType(Of frmreportview).Single
                                      Dim Rows = CType(V.viewGrid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R("FactNo") & " " & R("GoodCode") & " " & R("Amount")).ToArray
                                      V.Close()
-                                     Assert.Equal({"9101 1001 5", "9101 1002 7"}, Rows)
+                                     Assert.Equal({"9201 1001 5", "9201 1002 7"}, Rows)
                                  Finally
                                      G.Close()
                                  End Try
