@@ -39,6 +39,7 @@ CREATE TABLE GoodRDType (
     momentFlag bit NOT NULL DEFAULT 0,
     momEstimationFlag bit NOT NULL DEFAULT 0,
     momOpCode int NULL,
+    PricingType smallint NULL, -- 0: takes no part in pricing, 1: priced by its voucher, 2: at the average (NULL: by RDType)
     PRIMARY KEY (RDType, RecDlvType)
 )
 GO
@@ -202,7 +203,8 @@ SELECT h.idRD, d.RD_UID, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, t.
     g.CountUnit, g.SecondUnit, ISNULL(g.UnitsRatio, 1) AS UnitsRatio, g.GID AS GGId, d.Amount, d.SecondAmount, d.Fee, d.Price, d.RowDesc,
     d.BaseType, d.BaseInv, d.BaseTypeNo, d.BaseYear, d.BaseNo, d.BaseItemID, d.BaseItemRow, d.idBaseRD AS IdBaseRD, d.BatchNo, d.BatchYear,
     d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID,
-    t.BackFlag, ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS CompeletedAmount, d.MatPrice, d.OverPrice, d.WagePrice
+    t.BackFlag, ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS CompeletedAmount, d.MatPrice, d.OverPrice, d.WagePrice,
+    ISNULL(t.PricingType, h.RDType) AS PricingType
 FROM GoodRecDlvH h
 JOIN GoodRecDlv d ON d.idRD = h.idRD
 LEFT JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo

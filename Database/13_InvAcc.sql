@@ -102,3 +102,65 @@ CREATE TABLE I_Location (
     LcnActive bit NOT NULL DEFAULT 1
 )
 GO
+-- 013 pricing
+-- Goods of a category (all of it: '%', else a list "code1, code2") that moved up to a date, with the dates pricing starts from (frmCalculatePricing).
+-- MinActDate/MaxActDate: first/last move taking part in pricing; AdjustmentDate: first delivery not priced yet (0: all priced).
+CREATE FUNCTION dbo.Ina_fnCalculatePriceListInv (@FinancYear nvarchar(4), @ToDate int, @CatCode int, @GoodCode nvarchar(4000), @InvList nvarchar(4000))
+RETURNS TABLE
+AS
+RETURN
+SELECT g.GoodCode, g.GoodName, g.CatCode, a.strMinActDate, a.strMaxActDate, a.MinActDate, a.MaxActDate, ISNULL(a.AdjustmentDate, 0) AS AdjustmentDate,
+    CASE WHEN a.AdjustmentDate IS NULL THEN 0 ELSE 1 END AS PricingType,
+    CASE WHEN a.AdjustmentDate IS NULL THEN N'قيمت گذاري شده' ELSE N'قيمت گذاري نشده' END AS PricingTypeDesc,
+    ISNULL(g.CalculatePricingType, 0) AS CalculatePricingType,
+    CASE ISNULL(g.CalculatePricingType, 0) WHEN 0 THEN 'AVG' WHEN 1 THEN 'FIFO' WHEN 2 THEN 'LIFO' END AS CalculatePricingTypeDesc
+FROM (SELECT GoodCode, MIN(RDDate) AS MinActDate, MAX(RDDate) AS MaxActDate, MIN(StrDate) AS strMinActDate, MAX(StrDate) AS strMaxActDate,
+        MIN(CASE WHEN RDType = 2 AND Price IS NULL THEN RDDate END) AS AdjustmentDate
+    FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND RDDate <= @ToDate AND PricingType <> 0
+        AND (ISNULL(@InvList, '') = '' OR ',' + REPLACE(@InvList, ' ', '') + ',' LIKE '%,' + CAST(InvCode AS nvarchar(10)) + ',%')
+    GROUP BY GoodCode) a
+JOIN Good g ON g.GoodCode = a.GoodCode
+WHERE (@CatCode IS NULL OR g.CatCode = @CatCode)
+    AND (g.GoodCode LIKE @GoodCode OR ',' + REPLACE(@GoodCode, ' ', '') + ',' LIKE '%,' + g.GoodCode + ',%')
+GO
+CREATE PROCEDURE Ina_spCalculatePriceList @FinancYear nvarchar(4), @ToDate int, @CatCode int, @GoodList nvarchar(4000)
+AS
+SELECT * FROM dbo.Ina_fnCalculatePriceListInv(@FinancYear, @ToDate, @CatCode, @GoodList, '') ORDER BY GoodCode
+GO
+-- Prices a good's deliveries of one day (in one warehouse, or all: NULL) at the weighted average of the stock before them:
+-- the receipts up to that day and the deliveries before it. Fails (and notes why in #GoodList when the caller made it) on a receipt
+-- without price, an earlier delivery not priced yet, or no stock; a day without deliveries there has nothing to price.
+CREATE PROCEDURE Ina_spAVGCalculatePriceInv @FinancYear nvarchar(4), @GoodCode nvarchar(30), @RDDate int, @SysCode smallint, @UserCode int,
+    @InvCode int, @IdCalculate int
+AS
+BEGIN
+    DECLARE @Qty float, @Val float, @Err nvarchar(250)
+    IF NOT EXISTS (SELECT 1 FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND PricingType <> 0 AND RDType = 2
+        AND RDDate = @RDDate AND (@InvCode IS NULL OR InvCode = @InvCode)) RETURN 0
+    SELECT @Qty = SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), @Val = SUM(CASE RDType WHEN 1 THEN Price ELSE -Price END),
+        @Err = MAX(CASE WHEN RDType = 1 AND Price IS NULL THEN N'رسيد بدون مبلغ' WHEN RDType = 2 AND Price IS NULL THEN N'حواله قبلي قيمت گذاري نشده' END)
+    FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND PricingType <> 0 AND (@InvCode IS NULL OR InvCode = @InvCode)
+        AND (RDDate < @RDDate OR (RDDate = @RDDate AND RDType = 1))
+    IF @Err IS NULL AND ISNULL(@Qty, 0) < (SELECT SUM(Amount) FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND PricingType <> 0
+        AND RDType = 2 AND RDDate = @RDDate AND (@InvCode IS NULL OR InvCode = @InvCode)) SET @Err = N'موجودي كافي نيست'
+    IF @Err IS NOT NULL
+    BEGIN
+        IF OBJECT_ID('tempdb..#GoodList') IS NOT NULL UPDATE #GoodList SET ErrDesc = @Err WHERE GoodCode = @GoodCode AND RDDate = @RDDate
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    UPDATE GoodRecDlv SET Fee = @Val / @Qty, Price = ROUND(Amount * @Val / @Qty, 0)
+    WHERE RD_UID IN (SELECT RD_UID FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND PricingType <> 0 AND RDType = 2
+        AND RDDate = @RDDate AND (@InvCode IS NULL OR InvCode = @InvCode))
+    IF OBJECT_ID('tempdb..#GoodList') IS NOT NULL UPDATE #GoodList SET PricingType = 0, strPricingType = N'قيمت گذاري شده' WHERE GoodCode = @GoodCode
+    RETURN 0
+END
+GO
+CREATE PROCEDURE Ina_spAVGCalculatePrice @FinancYear nvarchar(4), @GoodCode nvarchar(30), @RDDate int, @SysCode smallint, @UserCode int, @IdCalculate int
+AS
+BEGIN
+    DECLARE @R int
+    EXEC @R = Ina_spAVGCalculatePriceInv @FinancYear, @GoodCode, @RDDate, @SysCode, @UserCode, NULL, @IdCalculate
+    RETURN @R
+END
+GO

@@ -168,7 +168,7 @@ EndofSub:
         UserAcR = JMPUB.UserAccess.AccessRight(0, 0, 2)
 
         '### Load Category
-        If CallType = 0 Then
+        If CallType <> 2 Then
             dt = JMPUB.SQLLib.SelectX(" Select CatCode , Ltrim(RTrim(CatName)) as CatName From  GoodCategory  Where CatClassCode<>4 Order By CatCode ", , , True)
         ElseIf CallType = 2 Then
             dt = JMPUB.SQLLib.SelectX(" Select CatCode , Ltrim(RTrim(CatName)) as CatName From  GoodCategory  Where CatClassCode=4 Order By CatCode ", , , True)
@@ -177,6 +177,7 @@ EndofSub:
 
         If dt IsNot Nothing AndAlso dt.Rows.Count > 0 Then
             cmbCatCode.DataSource = dt
+            cmbCatCode.SelectedIndex = -1
             cmbCatCode.SelectedValue = dt.Rows(0).Item("CatCode")
             txtCatCode.Text = dt.Rows(0).Item("CatCode")
         End If
@@ -760,6 +761,7 @@ ends:
 
     Private Sub cmbCatCode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCatCode.SelectedIndexChanged
         Dim dt As DataTable
+        If CStr(cmbCatCode.SelectedValue) = "" Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         System.Windows.Forms.Application.DoEvents()
         ChkComboGood.Properties.Items.Clear()

@@ -1,0 +1,111 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' Pricing of receipts and deliveries (013_InvAcc) from frmMain's ribbon: the method per category, then the weighted average.
+Public Class PricingTests
+    ' Category Cat with good Good: receipts of 10 at 100 and 10 at 200 on 1405/09/01 and 09/03, a delivery of 4 on 09/05 (warehouse 1).
+    Private Shared Sub Seed(ByVal Cat As Integer, ByVal Good As String, ByVal FirstNo As Integer)
+        TestDb.LoggedIn()
+        SQLLib.ExecuteX("Delete From GoodRecDlv Where GoodCode = N'" & Good & "' Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
+                        " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
+                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode) Values (" & Cat & ", N'آزمون', 1)" &
+                        " Insert Into Good (GoodCode, GoodName, CatCode, CalculatePricingType) Values (N'" & Good & "', N'آزمون', " & Cat & ", 0)")
+        For Each V As Integer() In {New Integer() {1, 101, 0, 10, 100}, New Integer() {1, 101, 2, 10, 200}, New Integer() {2, 201, 4, 4, 0}}
+            Dim No As Integer = FirstNo + V(2) \ 2
+            SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" & V(0) & ", N'1405', 1, " & No & ", " & V(1) & ", " &
+                            DateConvert.DtoN("1405/09/0" & V(2) + 1) & ", N'1405/09/0" & V(2) + 1 & "')" &
+                            " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, RDType, FinancYear, InvCode, RDNo, N'" & Good & "', " &
+                            V(3) & ", " & If(V(4) = 0, "Null, Null", V(4) & ", " & V(3) * V(4)) & " From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No)
+        Next
+    End Sub
+
+    ' Clicks a ribbon button of the inventory-accounting tab and hands the dialog of type T it shows to Check, then closes it.
+    Private Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(Tb) Tb.Text = "حسابداري انبار").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
+                       Dim Failed As Exception = Nothing
+                       Dialogs.Answering(Of T)(Sub() Btn.PerformClick(), Sub(D)
+                                                                               Try
+                                                                                   Check(D)
+                                                                               Catch Ex As Exception
+                                                                                   Failed = Ex
+                                                                               Finally
+                                                                                   D.Close()
+                                                                               End Try
+                                                                           End Sub)
+                       If Failed IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failed).Throw()
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    Private Shared Function Priced(ByVal Good As String) As String
+        Return String.Join(" ", SQLLib.SelectX("Select Fee, Price From GoodRecDlv Where RDType = 2 And GoodCode = N'" & Good & "'").Rows(0).ItemArray)
+    End Function
+
+    ' The method chosen for the loaded category is written to its goods.
+    <Fact>
+    Public Sub PricingTypeChosenForACategoryIsSaved()
+        Ui.Run(Sub() Seed(9601, "PT1", 96001))
+        MainTests.FromRibbon("حسابداري انبار", "فرم تعيين نوع قيمت گذاري کالا",
+                             Sub(F)
+                                 Dim P = CType(F, frmCalculatePricingType)
+                                 P.cmbCategory.SelectedValue = 9601
+                                 P.cmdAction(2).PerformClick()
+                                 Assert.Equal({"PT1", "AVG"}, {P.flxTypeCalCulate.TextMatrix(1, 2), P.flxTypeCalCulate.TextMatrix(1, 4)})
+                                 P.Option1(1).Checked = True
+                                 P.Command1.PerformClick()
+                                 Assert.Contains("تغييرات ثبت شد", Dialogs.Answering(Sub() P.cmdAction(1).PerformClick()))
+                             End Sub)
+        Assert.Equal(1, CInt(TestDb.Scalar("Select CalculatePricingType From Good Where GoodCode = N'PT1'")))
+    End Sub
+
+    ' The delivery is priced at the average of the two receipts before it: (1000 + 2000) / 20 = 150, 4 x 150 = 600.
+    <Fact>
+    Public Sub DeliveryIsPricedAtTheWeightedAverageOfTheReceiptsBeforeIt()
+        Ui.Run(Sub() Seed(9602, "PT2", 96011))
+        Dim Texts As New List(Of String)
+        FromRibbon(Of frmCalculatePricing)("قيمت گذاري رسيد و حواله",
+                   Sub(D)
+                       D.cmbCatCode.SelectedValue = 9602
+                       CObj(D.Controls.Find("ChkComboGood", True)(0)).CheckAll()
+                       D.cmdLoadData.PerformClick()
+                       Assert.Equal({"PT2", "AVG", "3"}, {D.flxGoods.TextMatrix(1, 1), D.flxGoods.TextMatrix(1, 7), CStr(D.flxGoodDays.Rows - 1)})
+                       Texts = Dialogs.Answering(Sub()
+                                                     D.cmdCalculate.PerformClick()
+                                                     Do Until D.cmdCalculate.Visible
+                                                         Application.DoEvents()
+                                                     Loop
+                                                 End Sub)
+                   End Sub)
+        Assert.Contains("محاسبه انجام شد", Texts)
+        Assert.Equal("150 600", Priced("PT2"))
+    End Sub
+
+    ' Per warehouse: the same average within warehouse 1; a delivery beyond the stock is refused and left unpriced.
+    <Fact>
+    Public Sub PerWarehousePricingPricesWithinTheWarehouseAndRefusesMissingStock()
+        Ui.Run(Sub()
+                   Seed(9603, "PT3", 96021)
+                   SQLLib.ExecuteX("Update GoodRecDlv Set Amount = 30 Where RDType = 2 And GoodCode = N'PT3'")
+               End Sub)
+        FromRibbon(Of frmCalculatePricingInv)("قيمت گذاري رسيد / تحويل به تفکیک انبار ...",
+                   Sub(D)
+                       D.cmbCatCode.SelectedValue = 9603
+                       D.cmdLoadData.PerformClick()
+                       Dialogs.Answering(Sub() D.cmdCalculate.PerformClick())
+                       Assert.Equal("موجودي كافي نيست", D.flxGoodDays.TextMatrix(3, 4))
+                       SQLLib.ExecuteX("Update GoodRecDlv Set Amount = 4 Where RDType = 2 And GoodCode = N'PT3'")
+                       D.CmdResetRet.PerformClick()
+                       D.cmdLoadData.PerformClick()
+                       Dialogs.Answering(Sub() D.cmdCalculate.PerformClick())
+                   End Sub)
+        Assert.Equal("150 600", Priced("PT3"))
+    End Sub
+End Class
