@@ -76,7 +76,7 @@ Public Class PricingTests
                        D.cmbCatCode.SelectedValue = 9602
                        CObj(D.Controls.Find("ChkComboGood", True)(0)).CheckAll()
                        D.cmdLoadData.PerformClick()
-                       Assert.Equal({"PT2", "AVG", "3"}, {D.flxGoods.TextMatrix(1, 1), D.flxGoods.TextMatrix(1, 7), CStr(D.flxGoodDays.Rows - 1)})
+                       Assert.Equal({"PT2", "AVG", "1405/09/05", "4(1)"}, {D.flxGoods.TextMatrix(1, 1), D.flxGoods.TextMatrix(1, 7), D.flxGoodDays.TextMatrix(1, 1), D.flxGoodDays.TextMatrix(1, 3)})
                        Texts = Dialogs.Answering(Sub()
                                                      D.cmdCalculate.PerformClick()
                                                      Do Until D.cmdCalculate.Visible
@@ -98,9 +98,10 @@ Public Class PricingTests
         FromRibbon(Of frmCalculatePricingInv)("قيمت گذاري رسيد / تحويل به تفکیک انبار ...",
                    Sub(D)
                        D.cmbCatCode.SelectedValue = 9603
+                       CObj(D.Controls.Find("ChkComboInv", True)(0)).CheckAll()
                        D.cmdLoadData.PerformClick()
                        Dialogs.Answering(Sub() D.cmdCalculate.PerformClick())
-                       Assert.Equal("موجودي كافي نيست", D.flxGoodDays.TextMatrix(3, 4))
+                       Assert.Equal("موجودي كافي نيست", D.flxGoodDays.TextMatrix(1, 4))
                        SQLLib.ExecuteX("Update GoodRecDlv Set Amount = 4 Where RDType = 2 And GoodCode = N'PT3'")
                        D.CmdResetRet.PerformClick()
                        D.cmdLoadData.PerformClick()

@@ -223,7 +223,7 @@ EndofSub:
         End If
     End Sub
     Private Sub txtCatCode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCatCode.TextChanged
-        cmbCatCode.SelectedValue = Trim(txtCatCode.Text)
+        cmbCatCode.SelectedValue = CInt(Val(txtCatCode.Text))
     End Sub
 
     Private Function SqlLiteralText(ByVal Value As Object) As String

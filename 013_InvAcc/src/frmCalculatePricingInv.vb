@@ -213,7 +213,7 @@ L1: QueryErrors(False)
 		End If
 	End Sub
 	Private Sub txtCatCode_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCatCode.TextChanged
-		cmbCatCode.SelectedValue = Trim(txtCatCode.Text)
+		cmbCatCode.SelectedValue = CInt(Val(txtCatCode.Text))
 	End Sub
     Public Sub FillGoodDays(ByRef Row_ As Integer)
         On Error GoTo L0
