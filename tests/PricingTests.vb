@@ -4,14 +4,14 @@ Imports Xunit
 
 ' Pricing of receipts and deliveries (013_InvAcc) from frmMain's ribbon: the method per category, then the weighted average.
 Public Class PricingTests
-    ' Category Cat with good Good: receipts of 10 at 100 and 10 at 200 on 1405/09/01 and 09/03, a delivery of 4 on 09/05 (warehouse 1).
+    ' Category Cat with good Good: receipts of 10 at 100 and 30 at 200 on 1405/09/01 and 09/03, a delivery of 4 on 09/05 (warehouse 1).
     Private Shared Sub Seed(ByVal Cat As Integer, ByVal Good As String, ByVal FirstNo As Integer)
         TestDb.LoggedIn()
         SQLLib.ExecuteX("Delete From GoodRecDlv Where GoodCode = N'" & Good & "' Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
                         " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
                         " Insert Into GoodCategory (CatCode, CatName, CatclassCode) Values (" & Cat & ", N'آزمون', 1)" &
                         " Insert Into Good (GoodCode, GoodName, CatCode, CalculatePricingType) Values (N'" & Good & "', N'آزمون', " & Cat & ", 0)")
-        For Each V As Integer() In {New Integer() {1, 101, 0, 10, 100}, New Integer() {1, 101, 2, 10, 200}, New Integer() {2, 201, 4, 4, 0}}
+        For Each V As Integer() In {New Integer() {1, 101, 0, 10, 100}, New Integer() {1, 101, 2, 30, 200}, New Integer() {2, 201, 4, 4, 0}}
             Dim No As Integer = FirstNo + V(2) \ 2
             SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" & V(0) & ", N'1405', 1, " & No & ", " & V(1) & ", " &
                             DateConvert.DtoN("1405/09/0" & V(2) + 1) & ", N'1405/09/0" & V(2) + 1 & "')" &
@@ -66,7 +66,7 @@ Public Class PricingTests
         Assert.Equal(1, CInt(TestDb.Scalar("Select CalculatePricingType From Good Where GoodCode = N'PT1'")))
     End Sub
 
-    ' The delivery is priced at the average of the two receipts before it: (1000 + 2000) / 20 = 150, 4 x 150 = 600.
+    ' The delivery is priced at the weighted average of the two receipts before it: (1000 + 6000) / 40 = 175, 4 x 175 = 700.
     <Fact>
     Public Sub DeliveryIsPricedAtTheWeightedAverageOfTheReceiptsBeforeIt()
         Ui.Run(Sub() Seed(9602, "PT2", 96011))
@@ -85,7 +85,7 @@ Public Class PricingTests
                                                  End Sub)
                    End Sub)
         Assert.Contains("محاسبه انجام شد", Texts)
-        Assert.Equal("150 600", Priced("PT2"))
+        Assert.Equal("175 700", Priced("PT2"))
     End Sub
 
     ' Per warehouse: the same average within warehouse 1; a delivery beyond the stock is refused and left unpriced.
@@ -93,7 +93,7 @@ Public Class PricingTests
     Public Sub PerWarehousePricingPricesWithinTheWarehouseAndRefusesMissingStock()
         Ui.Run(Sub()
                    Seed(9603, "PT3", 96021)
-                   SQLLib.ExecuteX("Update GoodRecDlv Set Amount = 30 Where RDType = 2 And GoodCode = N'PT3'")
+                   SQLLib.ExecuteX("Update GoodRecDlv Set Amount = 50 Where RDType = 2 And GoodCode = N'PT3'")
                End Sub)
         FromRibbon(Of frmCalculatePricingInv)("قيمت گذاري رسيد / تحويل به تفکیک انبار ...",
                    Sub(D)
@@ -107,6 +107,6 @@ Public Class PricingTests
                        D.cmdLoadData.PerformClick()
                        Dialogs.Answering(Sub() D.cmdCalculate.PerformClick())
                    End Sub)
-        Assert.Equal("150 600", Priced("PT3"))
+        Assert.Equal("175 700", Priced("PT3"))
     End Sub
 End Class
