@@ -270,7 +270,7 @@ Error_Handler:
 
     Private Sub txtCategory_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtCategory.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
-        cmbCategory.SelectedValue = txtCategory.Text
+        cmbCategory.SelectedValue = CInt(Val(txtCategory.Text))
         ' Empty text clears the selection, so LoadData applies no category filter.
         If txtCategory.Text = "" Then
             cmbCategory.SelectedIndex = -1
