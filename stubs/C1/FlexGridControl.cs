@@ -999,7 +999,7 @@ namespace C1.Win.C1FlexGrid
             var parts = (item ?? "").Split(ClipSeparators.Length > 0 ? ClipSeparators[0] : '\t');
             for (int c = 0; c < parts.Length && c < cols.Count; c++) if (parts[c] != "") { if (!SetData(r, c, parts[c], true)) SetData(r, c, parts[c], false); }
         }
-        public void RemoveItem() => RemoveItem(row);
+        public void RemoveItem() => RemoveItem(rows.Count - 1);
         public void RemoveItem(int index) { if (index >= 0 && index < rows.Count) rows.Remove(index); }
 
         // ---- filters: a row shows when every column's condition holds
