@@ -35,6 +35,7 @@ class Engine
     public string DbName, User; readonly string loginDb;
     public Func<bool> Cancelled = () => false;
     SqliteConnection cn;
+    long? trgIdentity; // @@IDENTITY after a statement whose triggers inserted: the statement's own (the trigger tables here keep no identity)
     readonly Translator tr;
     Frame frame = new();
     int tranCount, tempSeq;
@@ -225,7 +226,7 @@ class Engine
                 val = v[3..].ToLowerInvariant() switch
                 {
                     "rowcount" => rowCount, "fetch_status" => (long)fetchStatus, "trancount" => (long)tranCount, "error" => (long)errNo,
-                    "spid" => 51L, "version" => "Microsoft SQL Server (stand-in on SQLite)", "servername" => "SQLSTANDIN", "language" => "us_english", "nestlevel" => 1L,
+                    "identity" => trgIdentity ?? SQLitePCL.raw.sqlite3_last_insert_rowid(cn.Handle), "spid" => 51L, "version" => "Microsoft SQL Server (stand-in on SQLite)", "servername" => "SQLSTANDIN", "language" => "us_english", "nestlevel" => 1L,
                     _ => null
                 };
             else if (!frame.Vars.TryGetValue(v, out val)) throw new SqlError(137, $"Must declare the scalar variable \"{v}\".");
@@ -485,6 +486,7 @@ class Engine
             else foreach (var (x, _) in SplitCommas(t, k + 1, s.B)) Scalar("UPDATE main.__procs SET disabled = @d WHERE name = @n", ("@d", off ? 1 : 0), ("@n", t[x].Last));
             return Flow.Normal;
         }
+        if (s.Kind == "insert") trgIdentity = null;
         var trg = s.Kind is "insert" or "update" or "delete" ? Triggers(s) : null;
         if (trg == null || trg.Count == 0) { Sql(s, o); return Flow.Normal; }
         WithTriggers(s, o, trg);
@@ -534,6 +536,7 @@ class Engine
         if (ev != "INSERT") Exec($"CREATE TEMP TRIGGER __td AFTER {ev} ON main.{tq} BEGIN INSERT INTO deleted VALUES ({Row("OLD")}); END");
         try { Sql(s, o); }
         finally { Exec("DROP TRIGGER IF EXISTS temp.__ti"); Exec("DROP TRIGGER IF EXISTS temp.__td"); }
+        long lastId = SQLitePCL.raw.sqlite3_last_insert_rowid(cn.Handle);
         // a row changed twice by one statement (date columns are normalised by a second update) counts once
         foreach (var (n, agg) in new[] { ("inserted", "MAX"), ("deleted", "MIN") })
         {
@@ -550,7 +553,7 @@ class Engine
             }
         }
         catch { if (own && tranCount > 0) Rollback(); throw; }
-        finally { updatedCols = keepUpd; foreach (var n in new[] { "inserted", "deleted" }) Exec($"DROP TABLE IF EXISTS temp.{n}"); }
+        finally { updatedCols = keepUpd; foreach (var n in new[] { "inserted", "deleted" }) Exec($"DROP TABLE IF EXISTS temp.{n}"); trgIdentity = lastId; }
         if (own && tranCount > 0) Commit();
     }
 

@@ -356,7 +356,6 @@ class Translator
         if (v.StartsWith("@@"))
         {
             string n = v[2..].ToLowerInvariant();
-            if (n == "identity") return "last_insert_rowid()";
             cur.Vars.Add("@__" + n); return "@__" + n;
         }
         var tv = eng.TableVar(v);
