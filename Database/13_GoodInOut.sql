@@ -366,8 +366,8 @@ FROM GoodRDBaseV v
 LEFT JOIN Good g ON g.GoodCode = v.GoodCode
 GO
 -- Change logs that frmGoodInOut and frmDocumentRecodring show through frmDataView: a header row per insert (Ins), update (Up) or delete (Del); the lines as they were written.
+-- No identity column here: frmGoodInOut reads the saved header's idRD back with @@identity, which would return this trigger-kept row's.
 CREATE TABLE Z_ArchGoodRecDlvH (
-    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     actionDate datetime NOT NULL DEFAULT GETDATE(),
     UserCode int NULL,
     hostName nvarchar(128) NULL,
@@ -460,4 +460,23 @@ BEGIN
     SELECT U.UserID, HOST_NAME(), APP_NAME(), 'Del', d.AutoFlag, d.DocStatus, d.FinancYear, d.TempDocNo, d.AlDocNo, d.TotalDocNo, d.strDocDate, d.InsertDate, d.SystemCode, d.UserCode, d.DocOpCode, d.DocDesc
     FROM deleted d LEFT JOIN Z_Users U ON U.UserCode = d.UserCode WHERE NOT EXISTS (SELECT 1 FROM inserted)
 END
+GO
+-- 013 warehouse receipt
+-- Where each warehouse's inventory accounting stands: vouchers dated before CalcFDate lie in a closed period (Tools.invaccend, BackPeriodEnd).
+CREATE TABLE INA_LastState (
+    InvCode smallint NOT NULL PRIMARY KEY,
+    CalcFDate int NOT NULL DEFAULT 0
+)
+GO
+-- Voucher lines an invoice was issued on (FactItem1.RD_UID) and its number; only these two, as callers join it to GoodRecDlv and filter by its columns.
+CREATE VIEW factBilled
+AS
+SELECT RD_UID, FactNo FROM FactItem1 WHERE RD_UID IS NOT NULL
+GO
+-- May a voucher of the warehouse in the year still change: Mode 11 (12) when a later year holds a receipt (delivery) of the warehouse carrying this year's lines (BaseYear), else 0.
+CREATE PROCEDURE I_AllowChangeGLVH @FinancYear nvarchar(4), @InvCode int, @Date nvarchar(10)
+AS
+SELECT CASE WHEN EXISTS (SELECT 1 FROM GoodRecDlv WHERE InvCode = @InvCode AND RDType = 1 AND FinancYear > @FinancYear AND BaseYear = @FinancYear) THEN 11
+            WHEN EXISTS (SELECT 1 FROM GoodRecDlv WHERE InvCode = @InvCode AND RDType = 2 AND FinancYear > @FinancYear AND BaseYear = @FinancYear) THEN 12
+            ELSE 0 END AS Mode
 GO
