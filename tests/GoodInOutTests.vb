@@ -10,14 +10,10 @@ Public Class GoodInOutTests
 
     ' Types a cell as a user does: starts its editor, writes, ends the edit.
     Private Shared Sub Typed(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
-        IO.File.AppendAllText("/tmp/grdedit/dbg.txt", $"{G.vsfGoodList.Editor IsNot Nothing}{vbLf}")
         G.vsfGoodList.Select(Row, Col)
-        IO.File.AppendAllText("/tmp/grdedit/dbg.txt", $"{G.vsfGoodList.Editor IsNot Nothing} {G.vsfGoodList.Row},{G.vsfGoodList.Col}{vbLf}")
         If G.vsfGoodList.Editor Is Nothing Then Assert.True(G.vsfGoodList.StartEditing(Row, Col))
         G.vsfGoodList.EditText = Value
-        IO.File.AppendAllText("/tmp/grdedit/dbg.txt", $"{G.vsfGoodList.EditText}{vbLf}")
         Assert.True(G.vsfGoodList.FinishEditing())
-        IO.File.AppendAllText("/tmp/grdedit/dbg.txt", $"typed rows={G.vsfGoodList.Rows} r={G.vsfGoodList.Row} c={G.vsfGoodList.Col} {String.Join("|", Enumerable.Range(0, G.vsfGoodList.Cols).Select(Function(C) G.vsfGoodList.TextMatrix(Row, C)))}{vbLf}")
     End Sub
 
     ' Runs an action answering the message boxes and the error list (Errdlg) it shows; returns their texts.
@@ -34,8 +30,8 @@ Public Class GoodInOutTests
 
     ' A new voucher of warehouse 1 with lines (good, quantity), saved; returns the messages shown.
     Private Shared Function SavedNew(ByVal G As frmGoodInOut, ByVal ParamArray Lines As String()) As List(Of String)
+        Shown(Sub() G.cmdNew.PerformClick())
         Return Shown(Sub()
-                                     G.cmdNew.PerformClick()
                                      Assert.Equal("1", G.txtInvCode.Text)
                                      For I = 0 To Lines.Length - 1 Step 2
                                          Typed(G, I \ 2 + 1, 5, Lines(I))
@@ -53,21 +49,82 @@ Public Class GoodInOutTests
         Return String.Join(" ", SQLLib.SelectX("Select GoodCode, Amount From GoodRecDlv Where RDType = " & RDType & " And FinancYear = N'1405' And InvCode = 1 And RDNo = " & Val(RDNo) & " Order By ItemRow").Rows.Cast(Of DataRow).Select(Function(R) R(0) & "x" & R(1)))
     End Function
 
+    ' Voucher RDNo of warehouse 1 (RDType 1 receipt, 2 delivery) with one line, posted to the stock as the save posts it; an earlier copy goes first.
+    Private Shared Sub Seeded(ByVal RDType As Integer, ByVal RDNo As Integer, ByVal Good As String, ByVal Amount As Double, Optional ByVal BaseOf As Integer = 0)
+        SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', " & RDType & ", 1, " & RDNo)
+        SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" & RDType & ", N'1405', 1, " & RDNo & ", " & RDType * 100 + 1 & ", 20100, N'1405/01/11')")
+        Dim Id = TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = " & RDType & " And FinancYear = N'1405' And InvCode = 1 And RDNo = " & RDNo)
+        SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, idBaseRD) Select " & Id & ", " & RDType & ", N'1405', 1, " & RDNo & ", 1, N'" & Good & "', " & Amount & ", " &
+                        If(BaseOf = 0, "NULL", "(Select Min(RD_UID) From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = " & BaseOf & ")"))
+        SQLLib.ExecuteX("I_spDRInsert " & Id)
+    End Sub
+
+    ' Loads a saved voucher by its number, as Enter in the number box does.
+    Private Shared Sub Loaded(ByVal G As frmGoodInOut, ByVal RDNo As Integer)
+        G.mseRDNo.Text = CStr(RDNo)
+        Assert.Empty(Shown(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter))))
+        Assert.NotEqual("", G.vsfGoodList.TextMatrix(1, 5))
+    End Sub
+
     <Fact>
     Public Sub ReceiptOfTwoGoodsThenDeliveryMoveTheStockAndOverDeliveryIsRefused()
         Dim S1 = 0.0, S2 = 0.0
         Screen("رسيد انبار", Sub(G)
             S1 = Stock("1001") : S2 = Stock("1002")
-            Dim Boxes = SavedNew(G, "1001", "5", "1002", "3")
-            IO.File.AppendAllText("/tmp/grdedit/dbg.txt", String.Join(";", Boxes) & vbLf)
-            Assert.Equal("1001x5 1002x3", Lines(1, G.mseRDNo.Text))
+            Assert.Empty(SavedNew(G, "1001", "5", "1002", "3"))
+                Assert.Equal("1001x5 1002x3", Lines(1, G.mseRDNo.Text))
         End Sub)
         Assert.Equal({S1 + 5, S2 + 3}, {Stock("1001"), Stock("1002")})
         Screen("حواله انبار", Sub(G)
-            SavedNew(G, "1001", "2")
+            Assert.Empty(SavedNew(G, "1001", "2"))
             Assert.Equal("1001x2", Lines(2, G.mseRDNo.Text))
-            Assert.NotEmpty(SavedNew(G, "1002", CStr(S2 + 4)))
+            Assert.Contains("موجودي كالا براي اين تحويل كافي نيست", String.Join(" ", SavedNew(G, "1002", CStr(S2 + 4))))
         End Sub)
         Assert.Equal({S1 + 3, S2 + 3}, {Stock("1001"), Stock("1002")})
+    End Sub
+
+    <Fact>
+    Public Sub EditedReceiptRewritesItsLinesAndStockUnlessAnInvoiceWasIssuedOnIt()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From FactItem1 Where TypeNo = 1 And FinancYear = N'1405' And FactNo = 9201")
+        Seeded(1, 9201, "1001", 4)
+        Screen("رسيد انبار", Sub(G)
+            Dim S = Stock("1001")
+            Loaded(G, 9201)
+            Assert.Empty(Shown(Sub() G.TlbModify.PerformClick()))
+            Typed(G, 1, 13, "7")
+            Assert.Empty(Shown(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal("1001x7", Lines(1, "9201"))
+            Assert.Equal(S + 3, Stock("1001"))
+            SQLLib.ExecuteX("Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, RD_UID) Select 1, N'1405', 9201, 1, GoodCode, Amount, RD_UID From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = 9201")
+            Loaded(G, 9201)
+            Assert.Contains("براساس اين رسيد فاكتور به شماره: 9201 صادرشده است بنابراين قابل اصلاح نيست", Shown(Sub() G.TlbModify.PerformClick()))
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeletedReceiptLeavesNoRowsAndGivesItsStockBackUnlessADeliveryIsBasedOnItOrItsPeriodIsClosed()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Seeded(1, 9202, "1002", 6)
+        Seeded(2, 9202, "1002", 1, 9202)
+        Screen("رسيد انبار", Sub(G)
+            Dim S = Stock("1002")
+            Loaded(G, 9202)
+            Assert.Contains("تحويل با شماره 9202 در انبار: انبار مركزي بر اساس اين رسيد ثبت شده است", Shown(Sub() G.TlbDel.PerformClick()))
+            SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 2, 1, 9202")
+            SQLLib.ExecuteX("Insert Into INA_LastState (InvCode, CalcFDate) Values (1, 20101)")
+            Try
+                Loaded(G, 9202)
+                Shown(Sub() G.TlbDel.PerformClick())
+                Assert.Equal("1002x6", Lines(1, "9202"))
+            Finally
+                SQLLib.ExecuteX("Delete From INA_LastState Where InvCode = 1")
+            End Try
+            Loaded(G, 9202)
+            Shown(Sub() G.TlbDel.PerformClick())
+            Assert.Equal("", Lines(1, "9202"))
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo = 9202")))
+            Assert.Equal(S + 1 - 6, Stock("1002"))
+        End Sub)
     End Sub
 End Class
