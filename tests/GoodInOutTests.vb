@@ -32,13 +32,13 @@ Public Class GoodInOutTests
     Private Shared Function SavedNew(ByVal G As frmGoodInOut, ByVal ParamArray Lines As String()) As List(Of String)
         Shown(Sub() G.cmdNew.PerformClick())
         Return Shown(Sub()
-                                     Assert.Equal("1", G.txtInvCode.Text)
-                                     For I = 0 To Lines.Length - 1 Step 2
-                                         Typed(G, I \ 2 + 1, 5, Lines(I))
-                                         Typed(G, I \ 2 + 1, 13, Lines(I + 1))
-                                     Next
-                                     G.cmdSave.PerformClick()
-                                 End Sub)
+                         Assert.Equal("1", G.txtInvCode.Text)
+                         For I = 0 To Lines.Length - 1 Step 2
+                             Typed(G, I \ 2 + 1, 5, Lines(I))
+                             Typed(G, I \ 2 + 1, 13, Lines(I + 1))
+                         Next
+                         G.cmdSave.PerformClick()
+                     End Sub)
     End Function
 
     Private Shared Function Stock(ByVal Good As String) As Double
@@ -72,7 +72,7 @@ Public Class GoodInOutTests
         Screen("رسيد انبار", Sub(G)
             S1 = Stock("1001") : S2 = Stock("1002")
             Assert.Empty(SavedNew(G, "1001", "5", "1002", "3"))
-                Assert.Equal("1001x5 1002x3", Lines(1, G.mseRDNo.Text))
+            Assert.Equal("1001x5 1002x3", Lines(1, G.mseRDNo.Text))
         End Sub)
         Assert.Equal({S1 + 5, S2 + 3}, {Stock("1001"), Stock("1002")})
         Screen("حواله انبار", Sub(G)
