@@ -368,7 +368,7 @@ FROM GoodRDBaseV v
 LEFT JOIN Good g ON g.GoodCode = v.GoodCode
 GO
 -- Change logs that frmGoodInOut and frmDocumentRecodring show through frmDataView: a header row per insert (Ins), update (Up) or delete (Del); the lines as they were written.
--- No identity column here: frmGoodInOut reads the saved header's idRD back with @@identity, which would return this trigger-kept row's.
+-- No identity columns here: the screens read a saved row's id back with @@identity, which would return a trigger-kept row's.
 CREATE TABLE Z_ArchGoodRecDlvH (
     actionDate datetime NOT NULL DEFAULT GETDATE(),
     UserCode int NULL,
@@ -399,7 +399,6 @@ CREATE TABLE Z_ArchGoodRecDlvH (
 )
 GO
 CREATE TABLE Z_ArchGoodRecDlv (
-    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     actionDate datetime NOT NULL DEFAULT GETDATE(),
     RDType smallint NOT NULL,
     FinancYear nvarchar(4) NOT NULL,
@@ -416,7 +415,6 @@ CREATE TABLE Z_ArchGoodRecDlv (
 )
 GO
 CREATE TABLE Z_ArchA_AccDocuments (
-    idArch int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     actionDate datetime NOT NULL DEFAULT GETDATE(),
     userId nvarchar(50) NULL,
     hostName nvarchar(128) NULL,

@@ -5,9 +5,9 @@ Imports Xunit
 ' The reports 008_Buy and 006_Sale open by number, from their ribbon screens: the sales circulars' filter (597001)
 ' and the goods distribution sheet (970007).
 Public Class BuySaleTests
-    ' Types Value into the first value cell of field row Row of the open parameter screen.
+    ' Types Value into the first value cell of field row Row of the parameter screen opened last.
     Private Shared Function Typed(ByVal Row As Integer, ByVal Value As String) As frmReportGenerator
-        Dim G = Application.OpenForms.OfType(Of frmReportGenerator).Single
+        Dim G = Application.OpenForms.OfType(Of frmReportGenerator).Last
         G.reportField.StartEditing(Row, 4)
         G.reportField.EditText = Value
         G.reportField.FinishEditing()
