@@ -572,7 +572,8 @@ namespace DevExpress.XtraEditors
         }
         public void SetEditValue(object value) => EditValue = value;
         public void CheckAll() { foreach (var i in Properties.Items) i.CheckState = CheckState.Checked; EditValue = Properties.JoinChecked(false); }
-        protected internal override void OnPropertiesChanged() { base.OnPropertiesChanged(); if (Box != null) Box.ReadOnly = true; }
+        // As SynchronizeEditValueWithCheckedItems (on by default): items added checked give the edit value.
+        protected internal override void OnPropertiesChanged() { if (Properties.Items.Any(i => i.CheckState == CheckState.Checked)) EditValue = Properties.JoinChecked(false); base.OnPropertiesChanged(); if (Box != null) Box.ReadOnly = true; }
     }
 
     public class PopupContainerEdit : PopupBaseEdit
