@@ -318,7 +318,8 @@ CREATE TABLE CompanyPersonIdent (
     Spec27 nvarchar(200) NULL, Spec28 nvarchar(200) NULL, Spec29 nvarchar(200) NULL, Spec30 nvarchar(200) NULL, Spec31 nvarchar(200) NULL, Spec32 nvarchar(200) NULL,
     Spec33 nvarchar(200) NULL, Spec34 nvarchar(200) NULL, Spec35 nvarchar(200) NULL, Spec36 nvarchar(200) NULL, Spec37 nvarchar(200) NULL, Spec38 nvarchar(200) NULL,
     Spec39 nvarchar(200) NULL, Spec40 nvarchar(200) NULL, Spec41 nvarchar(200) NULL, Spec42 nvarchar(200) NULL, Spec43 nvarchar(200) NULL, Spec44 nvarchar(200) NULL,
-    Spec46 nvarchar(200) NULL, Spec48 nvarchar(200) NULL, Spec49 nvarchar(200) NULL
+    Spec46 nvarchar(200) NULL, Spec48 nvarchar(200) NULL, Spec49 nvarchar(200) NULL,
+    DistPath nvarchar(200) NULL
 )
 GO
 CREATE TABLE S_PromotionConditions (

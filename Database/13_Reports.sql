@@ -426,3 +426,12 @@ INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (1, 9970007, N'برگه ت�
 INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9970007, 1, 1, 1)
 GO
 -- (end of Buy and Sale reports)
+-- 006 distribution
+-- A datetime as its Persian date text "yyyy/mm/dd" (day 1 is 1971-03-21); frmDist shows the distribution date with it.
+CREATE FUNCTION dbo.MtoS (@D datetime)
+RETURNS nvarchar(10)
+AS
+BEGIN
+    RETURN dbo.NtoD(DATEDIFF(day, '19710320', @D))
+END
+GO

@@ -1,0 +1,65 @@
+Imports JMPUB
+Imports Xunit
+
+' 006_Sale's goods distribution (frmDist, ribbon "فروش" / "توزیع کالا"): the sale invoices of a route and dates listed,
+' and the distribution (date, sender, receiver, status) of the chosen ones kept in FactDeliveries.
+Public Class SaleDistTests
+    ' Invoices 9201-9203 of the current year by visitor 9209: 9201 and 9202 on 1405/09/05 for customers on two routes, 9203 a day later.
+    Private Shared Sub Invoices()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim Y = Pub1.objYear.Financyear, D = DateConvert.DtoN("1405/09/05")
+                   SQLLib.ExecuteX("Delete From FactDeliveries Where TypeNo = 12 And idFact Between 9201 And 9203 Delete From Fact Where TypeNo = 12 And FactNo Between 9201 And 9203" &
+                                   " Delete From CompanyPersonIdent Where CompanyCode In (9201, 9202) Delete From A_DetailAccIdent Where DetailAccCode In (9201, 9202)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9201, N'مشتري شمال')" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9202, N'مشتري جنوب')" &
+                                   " Insert Into CompanyPersonIdent (CompanyCode, DistPath) Values (9201, N'مسير شمال')" &
+                                   " Insert Into CompanyPersonIdent (CompanyCode, DistPath) Values (9202, N'مسير جنوب')" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9201, " & D & ", N'1405/09/05', 9201, 9209, 1, 100)" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9202, " & D & ", N'1405/09/05', 9202, 9209, 1, 200)" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9203, " & D + 1 & ", N'1405/09/06', 9201, 9209, 1, 300)")
+               End Sub)
+    End Sub
+
+    ' Fills the filters (dates, invoice range, route) and presses the load button; returns the listed invoices.
+    Private Shared Function Load(ByVal D As Sale.frmDist, ByVal Route As String) As String()
+        D.StartDate.Text = "1405/09/05" : D.End_Date.Text = "1405/09/05"
+        D.txtFNo.Text = "9201" : D.txtTNo.Text = "9203" : D.txtDistway.Text = Route
+        Assert.Empty(Dialogs.Answering(Sub() D.cmdLoad.PerformClick()))
+        Return Enumerable.Range(0, D.GV.RowCount).Select(Function(I) String.Join(" ", {"FactNo", "DisWay", "strDateDist"}.Select(Function(C) Convert.ToString(D.GV.GetRowCellValue(I, C))))).ToArray
+    End Function
+
+    ' The load lists the day's invoices of the route typed (all routes, in route order, when none), with today as the proposed distribution date.
+    <Fact>
+    Public Sub LoadListsTheInvoicesOfTheRouteAndDates()
+        Invoices()
+        MainTests.FromRibbon("فروش", "توزیع کالا",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmDist)
+                                 Assert.Equal({"9201 مسير شمال " & Pub1.curDate}, Load(D, "شمال"))
+                                 Assert.Equal({"9202", "9201"}, Load(D, "").Select(Function(R) R.Split(" "c)(0)).ToArray)
+                             End Sub)
+    End Sub
+
+    ' Date, sender, receiver and status applied to the chosen invoice are saved as its FactDeliveries row; the other stays undelivered.
+    <Fact>
+    Public Sub SaveKeepsTheDistributionOfTheChosenInvoices()
+        Invoices()
+        MainTests.FromRibbon("فروش", "توزیع کالا",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmDist)
+                                 Dim R = Array.IndexOf(Load(D, "").Select(Function(L) L.Split(" "c)(0)).ToArray, "9201")
+                                 D.GV.SetRowCellValue(R, "Sel", True)
+                                 D.MskDistDate.Text = "1405/09/07" : D.CmbTahvilD.Text = "راننده الف" : D.CmbTahvilG.Text = "انباردار" : D.CmbStatus.SelectedIndex = 0
+                                 Assert.Empty(Dialogs.Answering(Sub()
+                                                                    D.CmdDistAply.PerformClick() : D.CmdTahvilD.PerformClick()
+                                                                    D.CmdTahvilG.PerformClick() : D.CmdStatusApply.PerformClick()
+                                                                End Sub))
+                                 Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Of Form)(Sub() D.cmdsave.PerformClick(), Sub(E) E.Close()))
+                                 Assert.Equal("9201 توزیع شده", D.GV.GetRowCellValue(R, "FactNo") & " " & D.GV.GetRowCellValue(R, "statusDesc"))
+                             End Sub)
+        Dim Rows As DataTable = Nothing
+        Ui.Run(Sub() Rows = SQLLib.SelectX("Select idFact, STATUS, dbo.MtoS(StrDate) As D, Sender, receiver From FactDeliveries Where TypeNo = 12 And idFact Between 9201 And 9203"))
+        Assert.Equal({"9201 1 1405/09/07 راننده الف انباردار"}, Rows.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray)
+    End Sub
+End Class
