@@ -435,3 +435,16 @@ BEGIN
     RETURN dbo.NtoD(DATEDIFF(day, '19710320', @D))
 END
 GO
+-- 501035: the distribution list of sale invoices that Inv and Sale frmDist print for the invoices they show (TypeNo, FinancYear, FactNo).
+CREATE VIEW Sal_vuFactDist
+AS
+SELECT F.TypeNo, F.FinancYear, F.FactNo, F.StrDate, F.InvCode, F.DetailCode1, D1.DetailAccDesc AS CustomerName, D2.DetailAccDesc AS VisitorName,
+       F.FactPrice, CP.DistPath, ISNULL(FD.STATUS, 4) AS Status, dbo.MtoS(FD.StrDate) AS DistDate, FD.Sender, FD.receiver
+FROM Fact F
+LEFT JOIN FactDeliveries FD ON FD.TypeNo = F.TypeNo AND FD.FinancYear = F.FinancYear AND FD.idFact = F.FactNo
+LEFT JOIN A_DetailAccIdent D1 ON D1.DetailAccCode = F.DetailCode1
+LEFT JOIN A_DetailAccIdent D2 ON D2.DetailAccCode = F.DetailCode2
+LEFT JOIN CompanyPersonIdent CP ON CP.CompanyCode = F.DetailCode1
+GO
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, viewAlias, indivFlag, viewClass, Status, suppDetail, Description) VALUES (501035, N'وضعيت توزيع فاكتورهاي فروش', '501035.rpt', '\..\Indiv\', 'Sal_vuFactDist', 'V', 0, 1, 0, 0, N'فاكتورهاي فروش با مسير، تاريخ، تحويل دهنده و تحويل گيرنده توزيع')
+GO

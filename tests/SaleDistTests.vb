@@ -62,4 +62,22 @@ Public Class SaleDistTests
         Ui.Run(Sub() Rows = SQLLib.SelectX("Select idFact, STATUS, dbo.MtoS(StrDate) As D, Sender, receiver From FactDeliveries Where TypeNo = 12 And idFact Between 9201 And 9203"))
         Assert.Equal({"9201 1 1405/09/07 راننده الف انباردار"}, Rows.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray)
     End Sub
+
+    ' The print previews report 501035 for the listed invoices, with their routes, under the user's name.
+    <Fact>
+    Public Sub PrintShowsTheListedInvoicesOfReport501035()
+        Invoices()
+        MainTests.FromRibbon("فروش", "توزیع کالا",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmDist)
+                                 Load(D, "")
+                                 Assert.Empty(Dialogs.Answering(Sub() D.CmdChap.PerformClick()))
+                                 Dim P = Application.OpenForms.Cast(Of Form).Single(Function(O) O.Text.EndsWith("501035.rpt"))
+                                 Dim Rows = CType(P.Controls.OfType(Of DataGridView).Single.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(R) R("FactNo") & " " & R("DistPath")).ToArray
+                                 Dim Info = P.Controls.OfType(Of TextBox).Single.Text
+                                 P.Close()
+                                 Assert.Equal({"9201 مسير شمال", "9202 مسير جنوب"}, Rows.OrderBy(Function(R) R).ToArray)
+                                 Assert.Contains("UserName='" & Pub1.MyUserName & "'", Info)
+                             End Sub)
+    End Sub
 End Class

@@ -603,7 +603,7 @@ ERR_cmd:
 
                 '*****************COMMONFORMULAS for All Reports***********************
                 .Report1.Formulas(10) = "UserName='" & MyUserName & "' - " & curDate & " " & Now.TimeOfDay.ToString
-                .Report1.Formulas(10) = "_reportid='" & ReportId.ToString & "'"
+                .Report1.Formulas(11) = "_reportid='" & ReportId.ToString & "'"
                 '************************************************************************
                 .Report1.Action = 1
             End With

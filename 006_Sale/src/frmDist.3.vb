@@ -278,7 +278,7 @@ err:
                         " And  FactNo In (" & factnoStr & ")"
 
                 .Report1.Formulas(10) = "UserName='" & MyUserName & "' - " & curDate & " " & Now.TimeOfDay.ToString
-                .Report1.Formulas(10) = "_reportid='" & rprID & "'"
+                .Report1.Formulas(11) = "_reportid='" & rprID & "'"
                 ' Setting Action starts the report, so it must come after the file name,
                 ' connection, query and formulas are set.
                 .Report1.Action = 1
