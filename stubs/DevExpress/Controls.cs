@@ -166,6 +166,7 @@ namespace DevExpress.XtraEditors.Controls
         public CheckedListBoxItem(object value, string description, CheckState state) : this(value, description) { CheckState = state; }
         public CheckedListBoxItem(object value, string description, CheckState state, bool enabled) : this(value, description, state) { Enabled = enabled; }
         public CheckedListBoxItem(object value, string description, CheckState state, bool enabled, object tag) : this(value, description, state, enabled) { Tag = tag; }
+        public CheckedListBoxItem(object value, string description, bool isChecked, bool enabled, object tag) : this(value, description, isChecked ? CheckState.Checked : CheckState.Unchecked, enabled, tag) { }
         public object Value { get; set; }
         public string Description { get; set; }
         public CheckState CheckState { get; set; }
