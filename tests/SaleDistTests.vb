@@ -80,4 +80,24 @@ Public Class SaleDistTests
                                  Assert.Contains("UserName='" & Pub1.MyUserName & "'", Info)
                              End Sub)
     End Sub
+
+    ' 005_Inv's older copy of the screen (ribbon "انبار"), reached late-bound: the status applied to the chosen invoice is saved, dated today.
+    <Fact>
+    Public Sub InvCopySavesTheStatusOfTheChosenInvoice()
+        Invoices()
+        MainTests.FromRibbon("انبار", "توزیع کالا",
+                             Sub(D As Object)
+                                 D.StartDate.Text = "1405/09/05" : D.End_Date.Text = "1405/09/05" : D.txtFNo.Text = "9201" : D.txtTNo.Text = "9201"
+                                 Assert.Empty(Dialogs.Answering(Sub() D.cmdLoad.PerformClick()))
+                                 Dim GV As Object = Members.Field(D, "_GV")
+                                 Assert.Equal(1, GV.RowCount)
+                                 GV.SetRowCellValue(0, "Sel", True)
+                                 Members.Field(D, "_CmbStatus").SelectedIndex = 0
+                                 Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Of Form)(Sub()
+                                                                                             Members.Field(D, "_CmdStatusApply").PerformClick()
+                                                                                             D.cmdsave.PerformClick()
+                                                                                         End Sub, Sub(E) E.Close()))
+                             End Sub)
+        Ui.Run(Sub() Assert.Equal("1 " & Pub1.curDate, TestDb.Scalar("Select Cast(STATUS As nvarchar(2)) + ' ' + dbo.MtoS(StrDate) From FactDeliveries Where TypeNo = 12 And idFact = 9201")))
+    End Sub
 End Class
