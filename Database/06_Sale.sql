@@ -327,3 +327,9 @@ CREATE TABLE FactItem2 (
     PRIMARY KEY (TypeNo, FinancYear, FactNo, FactRowId)
 )
 GO
+-- 006 distribution
+-- frmDistitems (opened from Inv and Sale frmDist): the general-level trial balance of a year between two day numbers (DebtPrice, CredPrice per account).
+CREATE PROCEDURE A_BalTot2 @FinancYear nvarchar(4), @FDate int, @TDate int
+AS
+EXEC A_BalTot @FinancYear, @FDate, @TDate
+GO

@@ -100,4 +100,27 @@ Public Class SaleDistTests
                              End Sub)
         Ui.Run(Sub() Assert.Equal("1 " & Pub1.curDate, TestDb.Scalar("Select Cast(STATUS As nvarchar(2)) + ' ' + dbo.MtoS(StrDate) From FactDeliveries Where TypeNo = 12 And idFact = 9201")))
     End Sub
+
+    ' The distribution totals (frmDistitems) show the period's trial balance: a voucher of 1405/09/05 debits and credits 500.
+    <Fact>
+    Public Sub TotalsShowTheTrialBalanceOfTheListedPeriod()
+        Invoices()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_AccDocItems Where FinancYear = N'" & Pub1.objYear.Financyear & "' And TempDocNo = 9201 Delete From A_AccDocuments Where FinancYear = N'" & Pub1.objYear.Financyear & "' And TempDocNo = 9201" &
+                                     " Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'" & Pub1.objYear.Financyear & "', 9201, N'توزيع', " & DateConvert.DtoN("1405/09/05") & ", N'1405/09/05', 1, 1)" &
+                                     " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DebtPrice, CredPrice) Values (N'" & Pub1.objYear.Financyear & "', 9201, 11101, 500, 0)" &
+                                     " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DebtPrice, CredPrice) Values (N'" & Pub1.objYear.Financyear & "', 9201, 61101, 0, 500)"))
+        MainTests.FromRibbon("فروش", "توزیع کالا",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmDist)
+                                 Load(D, "")
+                                 Assert.Empty(Dialogs.Answering(Sub() D.cmdshowdist.PerformClick()))
+                                 Dim T As Object = Application.OpenForms("frmDistitems")
+                                 Try
+                                     Members.Invoke(T, "frmTotDocItem_Activated", T, EventArgs.Empty)
+                                     Assert.Equal({Tools.LPriceFormat(500), Tools.LPriceFormat(500), "1405/09/05"}, {T.SumDebtor.Text, T.SumCreditor.Text, T.StartDate.Text})
+                                 Finally
+                                     T.Close()
+                                 End Try
+                             End Sub)
+    End Sub
 End Class
