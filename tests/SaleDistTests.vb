@@ -4,7 +4,7 @@ Imports Xunit
 ' 006_Sale's goods distribution (frmDist, ribbon "فروش" / "توزیع کالا"): the sale invoices of a route and dates listed,
 ' and the distribution (date, sender, receiver, status) of the chosen ones kept in FactDeliveries.
 Public Class SaleDistTests
-    ' Invoices 9201-9203 of the current year by visitor 9209: 9201 and 9202 on 1405/09/05 for customers on two routes, 9203 a day later.
+    ' Invoices 9201-9203 of the current year (9201 sold without a visitor, the others by 9209): 9201 and 9202 on 1405/09/05 for customers on two routes, 9203 a day later.
     Private Shared Sub Invoices()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
@@ -15,7 +15,7 @@ Public Class SaleDistTests
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9202, N'مشتري جنوب')" &
                                    " Insert Into CompanyPersonIdent (CompanyCode, DistPath) Values (9201, N'مسير شمال')" &
                                    " Insert Into CompanyPersonIdent (CompanyCode, DistPath) Values (9202, N'مسير جنوب')" &
-                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9201, " & D & ", N'1405/09/05', 9201, 9209, 1, 100)" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9201, " & D & ", N'1405/09/05', 9201, NULL, 1, 100)" &
                                    " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9202, " & D & ", N'1405/09/05', 9202, 9209, 1, 200)" &
                                    " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice) Values (12, N'" & Y & "', 9203, " & D + 1 & ", N'1405/09/06', 9201, 9209, 1, 300)")
                End Sub)
