@@ -116,7 +116,7 @@ Public Class SaleDistTests
                                  Assert.Empty(Dialogs.Answering(Sub() D.cmdshowdist.PerformClick()))
                                  Dim T As Object = Application.OpenForms("frmDistitems")
                                  Try
-                                     Members.Invoke(T, "frmTotDocItem_Activated", T, EventArgs.Empty)
+                                     Members.Invoke(T, "frmTotDocItem_Activated", T, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
                                      Assert.Equal({Tools.LPriceFormat(500), Tools.LPriceFormat(500), "1405/09/05"}, {T.SumDebtor.Text, T.SumCreditor.Text, T.StartDate.Text})
                                  Finally
                                      T.Close()
