@@ -88,8 +88,12 @@ Public Class MaliTests
                     Members.Invoke(G, "reportField_AfterEdit", G.reportField, New C1.Win.C1FlexGrid.RowColEventArgs(5, 4))
                     G.returnButton.PerformClick()
                 End Sub)
-            Dialogs.Answering(Sub() O.ssCommand1.PerformClick())
-            Assert.Equal({9902}, CType(Members.Field(O, "adcdoc"), BindingSource).Cast(Of DataRowView).Select(Function(X) CInt(X("TempDocNo"))).ToArray())
+            Try
+                Dialogs.Answering(Sub() O.ssCommand1.PerformClick())
+                Assert.Equal({9902}, CType(Members.Field(O, "adcdoc"), BindingSource).Cast(Of DataRowView).Select(Function(X) CInt(X("TempDocNo"))).ToArray())
+            Finally
+                InvAcc.Dsc_Srch.fvpCond = ""
+            End Try
         End Sub)
     End Sub
 End Class
