@@ -336,3 +336,78 @@ CREATE VIEW A_DAI_ArzName
 AS
 SELECT D.DetailAccCode, D.ACode, Z.AName, Z.APrice FROM A_DetailAccIdent D INNER JOIN A_Arz Z ON Z.ACode = D.ACode
 GO
+-- 012 Mali closing
+-- The general accounts whose balance in the year's range is against their nature (AccNature 0 debit, 1 credit); any row stops the closing.
+CREATE PROCEDURE A_spAccNatureChange @FinancYear nvarchar(4), @SDate int, @EDate int
+AS
+SELECT T.TotalAccCode, T.TotalAccDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice
+FROM A_vwAccItems V INNER JOIN A_TotalAccIdent T ON T.TotalAccCode = V.TotalAccCode
+WHERE V.FinancYear = @FinancYear AND V.DocDate BETWEEN @SDate AND @EDate
+GROUP BY T.TotalAccCode, T.TotalAccDesc, T.AccNature
+HAVING (T.AccNature = 0 AND SUM(V.CredPrice) > SUM(V.DebtPrice)) OR (T.AccNature = 1 AND SUM(V.DebtPrice) > SUM(V.CredPrice))
+GO
+-- The P&L voucher: every account of the P&L groups (A_AccGroup.GrpType 2) with a balance in the year is reversed against @AstAccCode
+-- (z_config.CloseAst), on @DocNo (the earlier one, replaced) or the next number; the year keeps it as CloseDocNo. Returns closeDocNo, 0 when nothing to close.
+CREATE PROCEDURE A_spSoodZianDoc @FinancYear nvarchar(4), @AstAccCode int, @DocDate int, @UserCode int, @DocNo int
+AS
+DECLARE @No int, @Desc nvarchar(500), @Bal decimal(18,0)
+IF @DocNo > 0 EXEC A_spDeleteDoc @FinancYear, @DocNo
+SET @No = @DocNo
+IF @No <= 0 SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+SET @Desc = N'بستن حسابهاي سود و زياني سال ' + @FinancYear
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, UserCode) VALUES (@FinancYear, @No, @Desc, @DocDate, dbo.NtoD(@DocDate), 1, @UserCode)
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, A.TotalAccCode, I.AstAccCode, I.DetailAccCode, I.DetailAccCode2, I.DetailAccCode3, @Desc,
+    CASE WHEN SUM(I.CredPrice) > SUM(I.DebtPrice) THEN SUM(I.CredPrice) - SUM(I.DebtPrice) ELSE 0 END,
+    CASE WHEN SUM(I.DebtPrice) > SUM(I.CredPrice) THEN SUM(I.DebtPrice) - SUM(I.CredPrice) ELSE 0 END
+FROM A_AccDocItems I INNER JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode INNER JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
+    INNER JOIN A_AccSubGroup S ON S.SubGrpCode = T.SubGrpCode INNER JOIN A_AccGroup G ON G.GrpCode = S.GrpCode
+WHERE I.FinancYear = @FinancYear AND G.GrpType = 2 AND I.AstAccCode <> @AstAccCode AND NOT (I.TempDocNo = @No)
+GROUP BY A.TotalAccCode, I.AstAccCode, I.DetailAccCode, I.DetailAccCode2, I.DetailAccCode3
+HAVING SUM(I.DebtPrice) <> SUM(I.CredPrice)
+SELECT @Bal = ISNULL(SUM(DebtPrice) - SUM(CredPrice), 0) FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @No
+IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @No)
+BEGIN
+    DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @No
+    SELECT 0 AS closeDocNo
+    RETURN
+END
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, A.TotalAccCode, @AstAccCode, @Desc, CASE WHEN @Bal < 0 THEN -@Bal ELSE 0 END, CASE WHEN @Bal > 0 THEN @Bal ELSE 0 END
+FROM A_AstAccIdent A WHERE A.AstAccCode = @AstAccCode AND @Bal <> 0
+UPDATE A_FinancYearInf SET CloseDocNo = @No WHERE FinancYear = @FinancYear
+SELECT @No AS closeDocNo
+GO
+-- The closing voucher of @FinancYear (every account's balance of the year reversed, on @EDate) and the opening voucher of the next year
+-- (the same balances brought in, on @SDate), on the earlier numbers @EDocNo/@SDocNo (replaced) or the next ones; the years keep them as
+-- EndDocNo/StartDocNo. Returns EndDocNo and StartDocNo, 0 when no account has a balance. The last argument (150000 from the caller) is not used.
+CREATE PROCEDURE A_spCloseAcc @FinancYear nvarchar(4), @EDate int, @SDate int, @SystemCode smallint, @UserCode int, @EDocNo int, @SDocNo int, @MaxNo int = NULL
+AS
+DECLARE @Next nvarchar(4), @ENo int, @SNo int
+SET @Next = CAST(CAST(@FinancYear AS int) + 1 AS nvarchar(4))
+IF @EDocNo > 0 EXEC A_spDeleteDoc @FinancYear, @EDocNo
+IF @SDocNo > 0 EXEC A_spDeleteDoc @Next, @SDocNo
+SELECT @ENo = CASE WHEN @EDocNo > 0 THEN @EDocNo ELSE ISNULL(MAX(TempDocNo), 0) + 1 END FROM A_AccDocuments WHERE FinancYear = @FinancYear
+SELECT @SNo = CASE WHEN @SDocNo > 0 THEN @SDocNo ELSE ISNULL(MAX(TempDocNo), 0) + 1 END FROM A_AccDocuments WHERE FinancYear = @Next
+IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear GROUP BY AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3 HAVING SUM(DebtPrice) <> SUM(CredPrice))
+BEGIN
+    SELECT 0 AS EndDocNo, 0 AS StartDocNo
+    RETURN
+END
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode) VALUES (@FinancYear, @ENo, N'سند اختتاميه سال ' + @FinancYear, @EDate, dbo.NtoD(@EDate), 1, @SystemCode, @UserCode)
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @ENo, A.TotalAccCode, I.AstAccCode, I.DetailAccCode, I.DetailAccCode2, I.DetailAccCode3, N'سند اختتاميه سال ' + @FinancYear,
+    CASE WHEN SUM(I.CredPrice) > SUM(I.DebtPrice) THEN SUM(I.CredPrice) - SUM(I.DebtPrice) ELSE 0 END,
+    CASE WHEN SUM(I.DebtPrice) > SUM(I.CredPrice) THEN SUM(I.DebtPrice) - SUM(I.CredPrice) ELSE 0 END
+FROM A_AccDocItems I LEFT JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode
+WHERE I.FinancYear = @FinancYear AND NOT (I.TempDocNo = @ENo)
+GROUP BY A.TotalAccCode, I.AstAccCode, I.DetailAccCode, I.DetailAccCode2, I.DetailAccCode3
+HAVING SUM(I.DebtPrice) <> SUM(I.CredPrice)
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode) VALUES (@Next, @SNo, N'سند افتتاحيه سال ' + @Next, @SDate, dbo.NtoD(@SDate), 1, @SystemCode, @UserCode)
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice)
+SELECT @Next, @SNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, N'سند افتتاحيه سال ' + @Next, CredPrice, DebtPrice
+FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @ENo
+UPDATE A_FinancYearInf SET EndDocNo = @ENo WHERE FinancYear = @FinancYear
+UPDATE A_FinancYearInf SET StartDocNo = @SNo WHERE FinancYear = @Next
+SELECT @ENo AS EndDocNo, @SNo AS StartDocNo
+GO

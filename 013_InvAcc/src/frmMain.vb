@@ -129,7 +129,7 @@ Public Class frmMain
 20|تراز طبقه تفصيل|Mali|Mali.frmDetClasOverView|
 20|تعريف سال مالي|Mali|Mali.frmAccFinYear|
 20|سند اختتاميه و افتتاحيه|Mali|Mali.frmAccCloseDoc|
-20|سند سود و زيان انباشته|Mali|Mali.frmSoodZianDoc|
+20|سند سود و زيان|Mali|Mali.frmSoodZianDoc|
 20|سند سود و زيان انباشته|Mali|Mali.frmSoodZianAnbashteDoc|
 20|ثبت در دفاتر قانوني|Mali|Mali.frmTotalDoc|
 20|برگشت دفاتر قانوني|Mali|Mali.frmTotalDocBack|
