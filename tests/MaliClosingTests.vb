@@ -15,7 +15,7 @@ Public Class MaliClosingTests
                End Sub)
     End Sub
 
-    ' Clicks the "مالي" tab's button of that caption, presses the screen's save answering Yes, and returns the message texts.
+    ' Clicks the "مالي" tab's button of that caption, presses the screen's save answering Yes, and hands Check the screen and the message texts.
     Private Shared Sub SavedFromRibbon(Of T As Form)(ByVal Button As String, ByVal Save As Func(Of T, Button), ByVal Check As Action(Of T, List(Of String)))
         Ui.Run(Sub()
                    Dim M As New InvAcc.frmMain
