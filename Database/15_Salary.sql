@@ -385,3 +385,162 @@ INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 806, N'حكم حقوق�
 INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 820, N'حكم پيش نويس')
 INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 880, N'محاسبات حقوق')
 GO
+-- 015 salary vouchers
+-- Voucher lines staged by P_Doc_*_Create before P_Doc_Insert writes them (DetailAccCode2 = cost centre).
+CREATE TABLE P_DDocItemp (idRow int IDENTITY(1,1) NOT NULL PRIMARY KEY, AstAccCode int NULL, DetailAccCode int NULL, DetailAccCode2 int NULL,
+    ArticleDesc nvarchar(500) NULL, DebtPrice float NOT NULL DEFAULT 0, CredPrice float NOT NULL DEFAULT 0)
+GO
+-- Totals of the staged lines; the voucher is issued only when DmC is 0.
+CREATE VIEW P_DMakeDoc5 AS
+SELECT ROUND(ISNULL(SUM(DebtPrice), 0), 0) AS SumOfDebt, ROUND(ISNULL(SUM(CredPrice), 0), 0) AS SumOfCred, ROUND(ISNULL(SUM(DebtPrice - CredPrice), 0), 0) AS DmC FROM P_DDocItemp
+GO
+-- A month's voucher of each kind: the rows linked to it (DocYear = financial year, DocNo = temporary number) and its permanent number.
+CREATE VIEW PF41_V2 AS
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_Fish F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+GO
+CREATE VIEW PF54_V1 AS
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_Advance F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+GO
+-- The month's payslip amounts one per field (FName as in p_DSalaryAcc1/2); the absence deduction counts against the pay.
+CREATE VIEW P_vwFishFields AS
+SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'WorkPay' AS FName, WorkPay AS Amount FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'OverPay', OverPay FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'NightPay', NightPay FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'FridayPay', FridayPay FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'AbsenceDed', -AbsenceDed FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'EmpIns', EmpIns FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'BossIns', BossIns FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'IdelIns', IdelIns FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'Tax', Tax FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'Advance', Advance FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'NetPay', NetPay FROM P_Fish
+GO
+-- Salary voucher lines: each field debited on its account for the person's cost group (p_DSalaryAcc1, by cost centre) and credited on its
+-- account (p_DSalaryAcc2; advance and net pay per person); each non-continuous item on its account for the group (P_NCPayDefIdAst, else
+-- P_NcPayDefId.AstAcc), earnings debited and deductions credited. Rounding the lines leaves at most a rial a line, put on the first debit.
+CREATE PROCEDURE P_Doc_Fish_Create @Y int, @M int
+AS
+BEGIN
+    DECLARE @Art nvarchar(100), @D float
+    SET @Art = N'حقوق ' + CAST(@M AS nvarchar(2)) + N'/' + CAST(@Y AS nvarchar(4))
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+    SELECT A.Ast, NULLIF(F.CostCode, 0), ISNULL(A.DescR, A.FNamef) + N' ' + @Art, CASE WHEN SUM(F.Amount) > 0 THEN ROUND(SUM(F.Amount), 0) ELSE 0 END,
+           CASE WHEN SUM(F.Amount) < 0 THEN ROUND(-SUM(F.Amount), 0) ELSE 0 END
+    FROM P_vwFishFields F JOIN p_DSalaryAcc1 A ON A.FName = F.FName AND A.AstGroupCode = F.AstGroupCode
+    WHERE F.Yeeaar = @Y AND F.Moonth = @M GROUP BY A.Ast, F.CostCode, A.DescR, A.FNamef
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, ISNULL(A.DescR, A.FNamef) + N' ' + @Art,
+           CASE WHEN SUM(F.Amount) < 0 THEN ROUND(-SUM(F.Amount), 0) ELSE 0 END, CASE WHEN SUM(F.Amount) > 0 THEN ROUND(SUM(F.Amount), 0) ELSE 0 END
+    FROM P_vwFishFields F JOIN p_DSalaryAcc2 A ON A.FName = F.FName
+    WHERE F.Yeeaar = @Y AND F.Moonth = @M GROUP BY A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, A.DescR, A.FNamef
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+    SELECT ISNULL(A.AstAccCode, D.AstAcc), CASE WHEN D.DetailType = 1 THEN N.PCode ELSE NULLIF(D.Detail, 0) END, CASE WHEN N.PDType = 1 THEN NULLIF(F.CostCode, 0) END,
+           D.PDDesc + N' ' + @Art, CASE WHEN N.PDType = 1 THEN N.InAmount ELSE 0 END, CASE WHEN N.PDType = 0 THEN N.InAmount ELSE 0 END
+    FROM P_NCPayDef N JOIN P_Fish F ON F.Yeeaar = N.Yeeaar AND F.Moonth = N.Moonth AND F.Pcode = N.PCode
+    JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
+    LEFT JOIN P_NCPayDefIdAst A ON A.PdType = N.PDType AND A.PDCode = N.PDCode AND A.AstGroupCode = F.AstGroupCode
+    WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.InAmount <> 0
+    DELETE FROM P_DDocItemp WHERE DebtPrice = 0 AND CredPrice = 0
+    SELECT @D = SUM(CredPrice - DebtPrice) FROM P_DDocItemp
+    IF @D <> 0 AND ABS(@D) <= (SELECT COUNT(*) FROM P_DDocItemp) + (SELECT COUNT(*) FROM P_Fish WHERE Yeeaar = @Y AND Moonth = @M)
+        UPDATE P_DDocItemp SET DebtPrice = DebtPrice + @D WHERE idRow = (SELECT MIN(idRow) FROM P_DDocItemp WHERE DebtPrice > 0)
+END
+GO
+-- Advance voucher lines: each person's advance debited on P_Constant.AstAdvance, against the credit accounts stored with the advances.
+CREATE PROCEDURE P_Doc_Advance_Create @Y int, @M int
+AS
+BEGIN
+    DECLARE @Art nvarchar(100)
+    SET @Art = N'مساعده ' + CAST(@M AS nvarchar(2)) + N'/' + CAST(@Y AS nvarchar(4))
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, DebtPrice)
+    SELECT C.AstAdvance, A.Pcode, @Art, A.Advance FROM P_Advance A LEFT JOIN P_Constant C ON 1 = 1 WHERE A.Yeeaar = @Y AND A.Moonth = @M AND A.Advance <> 0
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, CredPrice)
+    SELECT AstAccCred, NULLIF(DetailAccCred, 0), @Art, SUM(Advance) FROM P_Advance WHERE Yeeaar = @Y AND Moonth = @M GROUP BY AstAccCred, DetailAccCred
+END
+GO
+-- Writes the staged lines as one automatic voucher of operation @OpCode (601 salary, 602 advance, 604 bonus, 605 severance, 606 leave)
+-- in financial year @Y, on number @TempDocNo (or, with -1, the year's next temporary number), dated @DocDate (else the month's last day),
+-- and links the month's rows of that kind to it.
+CREATE PROCEDURE P_Doc_Insert @OpCode int, @Y int, @M int, @DocDesc nvarchar(500) = NULL, @SysCode smallint = 8, @DocDate int = NULL, @TempDocNo int = -1, @UserCode int = NULL
+AS
+BEGIN
+    DECLARE @FY nvarchar(4), @idAutoDoc int
+    SET @FY = CAST(@Y AS nvarchar(4))
+    IF NOT EXISTS (SELECT 1 FROM P_DDocItemp) OR EXISTS (SELECT 1 FROM P_DDocItemp WHERE AstAccCode IS NULL OR AstAccCode NOT IN (SELECT AstAccCode FROM A_AstAccIdent))
+    BEGIN
+        RAISERROR (N'اقلام سند ناقص است', 16, 1)
+        RETURN -1
+    END
+    IF @DocDate IS NULL
+        SET @DocDate = dbo.DtoN(@FY + N'/' + RIGHT(N'0' + CAST(@M AS nvarchar(2)), 2) + CASE WHEN @M < 7 THEN N'/31' WHEN @M < 12 THEN N'/30' ELSE N'/29' END)
+    IF @TempDocNo IS NULL OR @TempDocNo <= 0
+        SELECT @TempDocNo = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FY
+    IF @DocDesc IS NULL
+        SET @DocDesc = CASE @OpCode WHEN 601 THEN N'سند حقوق' WHEN 602 THEN N'سند مساعده' WHEN 603 THEN N'سند پاداش' WHEN 604 THEN N'سند عيدي'
+                       WHEN 605 THEN N'سند بازخريد سنوات' ELSE N'سند مانده مرخصي' END + N' ' + CAST(@M AS nvarchar(2)) + N'/' + @FY
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode, DocOpCode)
+    VALUES (@FY, @TempDocNo, @DocDesc, @DocDate, dbo.NtoD(@DocDate), 1, @SysCode, @UserCode, @OpCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@DocDate, @UserCode, @OpCode, @SysCode, @FY, @TempDocNo)
+    SET @idAutoDoc = SCOPE_IDENTITY()
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FY, @TempDocNo, @idAutoDoc, A.TotalAccCode, I.AstAccCode, I.DetailAccCode, I.DetailAccCode2, I.ArticleDesc, ROUND(I.DebtPrice, 0), ROUND(I.CredPrice, 0)
+    FROM P_DDocItemp I JOIN A_AstAccIdent A ON A.AstAccCode = I.AstAccCode ORDER BY I.idRow
+    IF @OpCode = 601 UPDATE P_Fish SET DocYear = @Y, DocNo = @TempDocNo WHERE Yeeaar = @Y AND Moonth = @M
+    IF @OpCode = 602 UPDATE P_Advance SET DocYear = @Y, DocNo = @TempDocNo WHERE Yeeaar = @Y AND Moonth = @M
+    IF @OpCode = 604 UPDATE P_PGift SET DocYear = @Y, DocNo = @TempDocNo WHERE Yeeaar = @Y AND Moonth = @M
+    IF @OpCode = 605 UPDATE P_BuyCost SET DocYear = @Y, DocNo = @TempDocNo WHERE Yeeaar = @Y AND Moonth = @M
+    IF @OpCode = 606 UPDATE P_BuyRVac SET DocYear = @Y, DocNo = @TempDocNo WHERE Yeeaar = @Y AND Moonth = @M
+    RETURN 0
+END
+GO
+-- Deletes a temporary payroll voucher (a permanent one is refused) and unlinks the rows of any kind that pointed to it.
+CREATE PROCEDURE P_spDeleteDoc @FinancYear nvarchar(4), @TempDocNo int, @idAutoDoc int = NULL, @DocType int = NULL
+AS
+BEGIN
+    IF EXISTS (SELECT 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo AND AlDocNo <> 0)
+    BEGIN
+        RAISERROR (N'سند دائم است', 16, 1)
+        RETURN -1
+    END
+    DELETE FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+    DELETE FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+    DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
+    UPDATE P_Fish SET DocYear = NULL, DocNo = NULL WHERE DocYear = @FinancYear AND DocNo = @TempDocNo
+    UPDATE P_Advance SET DocYear = NULL, DocNo = NULL WHERE DocYear = @FinancYear AND DocNo = @TempDocNo
+    UPDATE P_PGift SET DocYear = NULL, DocNo = NULL WHERE DocYear = @FinancYear AND DocNo = @TempDocNo
+    UPDATE P_BuyCost SET DocYear = NULL, DocNo = NULL WHERE DocYear = @FinancYear AND DocNo = @TempDocNo
+    UPDATE P_BuyRVac SET DocYear = NULL, DocNo = NULL WHERE DocYear = @FinancYear AND DocNo = @TempDocNo
+    RETURN 0
+END
+GO
+-- Why a month's payroll voucher cannot be issued: the staff, fields and items whose account is not set or not defined.
+CREATE PROCEDURE P_Doc_Check @Y int, @M int
+AS
+SELECT F.Pcode, F.FName AS Problem, F.AstGroupCode AS Code FROM P_vwFishFields F LEFT JOIN p_DSalaryAcc1 A ON A.FName = F.FName AND A.AstGroupCode = F.AstGroupCode
+    LEFT JOIN p_DSalaryAcc2 B ON B.FName = F.FName
+WHERE F.Yeeaar = @Y AND F.Moonth = @M AND F.Amount <> 0 AND (A.FName IS NULL AND B.FName IS NULL
+    OR A.FName IS NOT NULL AND NOT EXISTS (SELECT 1 FROM A_AstAccIdent X WHERE X.AstAccCode = A.Ast)
+    OR B.FName IS NOT NULL AND NOT EXISTS (SELECT 1 FROM A_AstAccIdent X WHERE X.AstAccCode = B.Ast))
+UNION ALL
+SELECT N.PCode, D.PDDesc, N.PDCode FROM P_NCPayDef N JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
+JOIN P_Fish F ON F.Yeeaar = N.Yeeaar AND F.Moonth = N.Moonth AND F.Pcode = N.PCode
+LEFT JOIN P_NCPayDefIdAst A ON A.PdType = N.PDType AND A.PDCode = N.PDCode AND A.AstGroupCode = F.AstGroupCode
+WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.InAmount <> 0 AND NOT EXISTS (SELECT 1 FROM A_AstAccIdent X WHERE X.AstAccCode = ISNULL(A.AstAccCode, D.AstAcc))
+GO
+-- The salary fields the voucher account screens (014 frmDsalaryAcc1/2) set accounts for: pay and the employer's insurance debited for cost
+-- group 1 (the salary order's default group), deductions, the advance and the net pay credited.
+INSERT INTO P_CostAstGroup (AstGroupCode, AstGroupDesc) VALUES (1, N'عمومي')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'WorkPay', 1, N'كاركرد')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'OverPay', 1, N'اضافه كار')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'NightPay', 1, N'شب كاري')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'FridayPay', 1, N'جمعه كاري')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'AbsenceDed', 1, N'كسر غيبت')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'BossIns', 1, N'بيمه سهم كارفرما')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'IdelIns', 1, N'بيمه بيكاري')
+INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'EmpIns', N'بيمه سهم كارمند')
+INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'BossIns', N'بيمه سهم كارفرما')
+INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'IdelIns', N'بيمه بيكاري')
+INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'Tax', N'ماليات')
+INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'Advance', N'مساعده')
+INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'NetPay', N'خالص پرداختي')
+GO
