@@ -23,9 +23,9 @@ Public Class SalaryTests
                End Sub)
     End Sub
 
-    ' Opens the voucher screen of the ribbon button Button for the month, presses its save answering Yes to each question and closing the error
-    ' dialog; returns their texts.
-    Private Shared Function Issue(ByVal Button As String, ByVal Month As Integer) As List(Of String)
+    ' Opens the screen of the ribbon button Button for the month, lets Fill set it, presses its Save button answering Yes to each question and
+    ' closing the error dialog; returns their texts.
+    Private Shared Function Issue(ByVal Button As String, ByVal Month As Integer, Optional ByVal Save As String = "m_save", Optional ByVal Fill As Action(Of Form) = Nothing) As List(Of String)
         Dim Texts As New List(Of String)
         Ui.Run(Sub()
                    Dim M As New InvAcc.frmMain
@@ -37,6 +37,7 @@ Public Class SalaryTests
                        Dim F As Form = M.MdiChildren.Single
                        F.Controls.Find("Yeeaar", True).Single.Text = "1405"
                        CType(F.Controls.Find("Moonth", True).Single, ComboBox).SelectedIndex = Month - 1
+                       If Fill IsNot Nothing Then Fill(F)
                        Dim Tm As New Timer With {.Interval = 300}
                        AddHandler Tm.Tick, Sub()
                                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
@@ -49,7 +50,7 @@ Public Class SalaryTests
                                            End Sub
                        Tm.Start()
                        Try
-                           CType(F.Controls.Find("m_save", True).Single, Button).PerformClick()
+                           CType(F.Controls.Find(Save, True).Single, Button).PerformClick()
                        Finally
                            Tm.Dispose()
                        End Try
@@ -94,6 +95,16 @@ Public Class SalaryTests
             SQLLib.ExecuteX("Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax'")
             Ui.Run(Sub() Application.OpenForms.OfType(Of Form).Where(Function(F) F.GetType.Name = "frmDocProblem").ToList().ForEach(Sub(F) F.Close()))
         End Try
+    End Sub
+
+    ' The voucher deletion screen, given the number it shows, deletes the month's temporary salary voucher and unlinks the payslips.
+    <Fact>
+    Public Sub DeletionScreenDeletesTheTemporarySalaryVoucher()
+        Issue("سند حقوق", 12)
+        Dim No = CInt(TestDb.Scalar("Select Max(DocNo) From P_Fish Where Yeeaar = 1405 And Moonth = 12"))
+        Assert.Equal("حذف سند انجام شد ", Issue("فرم حذف اسناد حسابداري", 12, "cmd_DelDoc", Sub(F) F.Controls.Find("txtRnd", True).Single.Text = F.Controls.Find("lblRandom", True).Single.Text).Last)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No) + TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Fish Where Yeeaar = 1405 And Moonth = 12 And DocNo Is Not Null")))
     End Sub
 
     ' The advance voucher (op 602): the advance debited to the person on P_Constant.AstAdvance against its credit account.
