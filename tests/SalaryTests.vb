@@ -8,11 +8,11 @@ Public Class SalaryTests
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo In (Select DocNo From P_Fish Where Yeeaar = 1405 And Moonth = 12 Union Select DocNo From P_Advance Where Yeeaar = 1405 And Moonth = 11) " &
                        "Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (Select DocNo From P_Fish Where Yeeaar = 1405 And Moonth = 12 Union Select DocNo From P_Advance Where Yeeaar = 1405 And Moonth = 11) " &
-                       "Delete From P_Fish Where Yeeaar = 1405 And Moonth = 12 Delete From P_Advance Where Yeeaar = 1405 And Moonth = 11 Delete From A_AstAccIdent Where AstAccCode In (81101, 31101, 31201, 11401) " &
-                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (81101, N'هزينه حقوق', 811) " &
-                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (31101, N'حقوق پرداختني', 311) " &
-                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (31201, N'بيمه و ماليات پرداختني', 312) " &
-                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11401, N'مساعده كاركنان', 114) " &
+                       "Delete From P_Fish Where Yeeaar = 1405 And Moonth = 12 Delete From P_Advance Where Yeeaar = 1405 And Moonth = 11 " &
+                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
+                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
+                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31201, N'بيمه و ماليات پرداختني', 312 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31201) " &
+                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 11401, N'مساعده كاركنان', 114 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 11401) " &
                        "Update p_DSalaryAcc1 Set Ast = 81101 Update p_DSalaryAcc2 Set Ast = 31201 Update p_DSalaryAcc2 Set Ast = 31101 Where FName In (N'Advance', N'NetPay') " &
                        "Update P_Constant Set AstAdvance = 11401, AstCredAdvance = 31101 " &
                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, AstGroupCode, WorkPay, OverPay, NightPay, FridayPay, AbsenceDed, NCIn, NCOut, GrossPay, EmpIns, BossIns, IdelIns, Tax, Advance, NetPay) " &
