@@ -164,3 +164,75 @@ BEGIN
     RETURN @R
 END
 GO
+-- 013 stocktaking
+-- Count tags of a warehouse and month: the goods counted, their stock, the 1st-3rd counts, and the receipt/delivery a count made (VfyRDType/VfyRDNo).
+CREATE TABLE I_InvVerify (
+    FinancYear nvarchar(4) NOT NULL,
+    [Month] int NOT NULL,
+    InvCode smallint NOT NULL,
+    TagNo int NOT NULL,
+    GoodCode nvarchar(30) NULL,
+    BatchNo int NULL,
+    BatchYear nvarchar(4) NULL,
+    AttenFlag bit NOT NULL DEFAULT 0,
+    SerialNoBatch int NULL,
+    Stock float NULL,
+    CountFlag bit NULL,
+    ToDate int NULL,
+    strToDate nvarchar(10) NULL,
+    FirstAmount float NULL,
+    SecondAmount float NULL,
+    ThirdAmount float NULL,
+    FirstFaulty float NULL,
+    SecondFaulty float NULL,
+    ThirdFaulty float NULL,
+    VfyRDType smallint NULL,
+    VfyRDNo int NULL,
+    PRIMARY KEY (FinancYear, [Month], InvCode, TagNo)
+)
+GO
+-- Goods in stock of a warehouse with the tag each already has for the month (frmInvVerify_Generate).
+CREATE FUNCTION dbo.Inv_fnINVVerify (@FinancYear nvarchar(4), @Month int, @InvCode smallint, @GoodCode nvarchar(30))
+RETURNS TABLE
+AS
+RETURN (
+    SELECT S.FinancYear, S.InvCode, S.GoodCode, G.GoodName, G.CountUnit, B.batchDsc AS batchdesc, S.BatchNo, S.BatchYear, S.Stock,
+        CASE WHEN V.TagNo IS NULL THEN 0 ELSE 1 END AS CountFlag, G.StandardFee, G.SaleFee, G.AvgFee, G.Fee2, G.Fee3,
+        S.Stock * G.StandardFee AS StockStandardFee, S.Stock * G.SaleFee AS StockSaleFee, S.Stock * G.AvgFee AS StockAvgFee,
+        S.Stock * G.Fee2 AS StockFee2, S.Stock * G.Fee3 AS StockFee3, V.VfyRDType AS RDUse, V.TagNo, V.AttenFlag, V.SerialNoBatch
+    FROM GoodStock S
+    INNER JOIN Good G ON G.GoodCode = S.GoodCode
+    LEFT JOIN G_GoodBatch B ON B.FinancYear = S.BatchYear AND B.GoodCode = S.GoodCode AND B.BatchNo = S.BatchNo
+    LEFT JOIN I_InvVerify V ON V.FinancYear = S.FinancYear AND V.[Month] = @Month AND V.InvCode = S.InvCode AND V.GoodCode = S.GoodCode
+        AND ISNULL(V.BatchNo, 0) = S.BatchNo
+    WHERE S.FinancYear = @FinancYear AND S.InvCode = @InvCode AND S.GoodCode LIKE @GoodCode
+)
+GO
+-- Tags of a warehouse and month with the count in force (AmountMode 1-3; 0: not counted) (frmInvVerify_Ins2).
+CREATE FUNCTION dbo.Inv_fnAmountMode (@FinancYear nvarchar(4), @Month int, @InvCode smallint)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT V.*, G.GoodName, B.batchDsc AS BatchDesc,
+        CASE WHEN V.FirstAmount IS NULL THEN 0
+             WHEN V.FirstAmount = V.Stock OR V.SecondAmount IS NULL THEN 1
+             WHEN V.SecondAmount = V.Stock OR V.SecondAmount = V.FirstAmount OR V.ThirdAmount IS NULL THEN 2
+             ELSE 3 END AS AmountMode
+    FROM I_InvVerify V
+    INNER JOIN Good G ON G.GoodCode = V.GoodCode
+    LEFT JOIN G_GoodBatch B ON B.FinancYear = V.BatchYear AND B.GoodCode = V.GoodCode AND B.BatchNo = V.BatchNo
+    WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode
+)
+GO
+-- Deletes the receipts/deliveries the count of a warehouse and month made and frees its tags (frmInvVerify_DelRecDlv).
+CREATE PROCEDURE I_spInvVerifyRDDelete @FinancYear nvarchar(4), @Month int, @InvCode smallint
+AS
+BEGIN
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    DELETE FROM GoodRecDlv WHERE InvCode = @InvCode AND FinancYear = @FinancYear AND EXISTS (SELECT 1 FROM I_InvVerify V
+        WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode AND V.VfyRDType = GoodRecDlv.RDType AND V.VfyRDNo = GoodRecDlv.RDNo)
+    DELETE FROM GoodRecDlvH WHERE InvCode = @InvCode AND FinancYear = @FinancYear AND EXISTS (SELECT 1 FROM I_InvVerify V
+        WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode AND V.VfyRDType = GoodRecDlvH.RDType AND V.VfyRDNo = GoodRecDlvH.RDNo)
+    UPDATE I_InvVerify SET VfyRDType = NULL, VfyRDNo = NULL WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode
+END
+GO
