@@ -9,6 +9,7 @@ Friend Class frmInvVerify_time
     Private Sub DataCombo1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataCombo1.TextChanged
         Dim strSql As String
         Dim rsQuery As DataTable
+        If DataCombo1.SelectedIndex = -1 Then Exit Sub
 
         ' SelectedIndex is zero-based, so the first list item is month 1 and the last is month 12.
         strSql = " Financyear =" & Trim(Financyear.Text) & " And month = " & Month_Renamed.SelectedIndex + 1 & " And invcode =  " & DataCombo1.SelectedValue

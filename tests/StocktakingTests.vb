@@ -1,0 +1,129 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' Stocktaking (013_InvAcc) from frmMain's ribbon, on warehouse 74 of its own (goods ST1 with stock 5, ST2 with 7), removed after each test.
+Public Class StocktakingTests
+    Private Shared ReadOnly Property Year As String
+        Get
+            Return Pub1.objYear.Financyear
+        End Get
+    End Property
+
+    ' Warehouse 74 with its stock; Tagged adds tags 1 and 2 of month 12 for ST1 and ST2 (dated 1405/12/20 when Dated).
+    Private Shared Sub Seed(ByVal Tagged As Boolean, Optional ByVal Dated As Boolean = False)
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Clean()
+                   SQLLib.ExecuteX("Insert Into Inventory (InvCode, InvName) Values (74, N'انبار شمارش')" &
+                                   " If Not Exists (Select * From Good Where GoodCode = N'ST1') Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1')" &
+                                   " If Not Exists (Select * From Good Where GoodCode = N'ST2') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
+                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'-1', 5)" &
+                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'-1', 7)")
+                   If Tagged Then SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Values (N'" & Year & "', 12, 74, 1, N'ST1', N'-1', 1, 5, " &
+                                                  If(Dated, DateConvert.DtoN("1405/12/20") & ", N'1405/12/20'", "Null, Null") & ")" &
+                                                  " Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Select FinancYear, 12, 74, 2, N'ST2', N'-1', 2, 7, ToDate, strToDate From I_InvVerify Where InvCode = 74 And TagNo = 1")
+               End Sub)
+    End Sub
+
+    Private Shared Sub Clean()
+        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From Inventory Where InvCode = 74")
+    End Sub
+
+    ' Opens the ribbon button's screen, runs Check on it, then removes warehouse 74.
+    Private Shared Sub OnScreen(ByVal Button As String, ByVal Check As Action(Of Form))
+        Try
+            MainTests.FromRibbon("حسابداري انبار", Button, Check)
+        Finally
+            Ui.Run(Sub() Clean())
+        End Try
+    End Sub
+
+    Private Shared Function Rows(ByVal Sql As String) As String()
+        Return SQLLib.SelectX(Sql & " From I_InvVerify Where InvCode = 74 Order By TagNo").Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray()
+    End Function
+
+    ' Presses the first button (Yes, or OK) of every message box Act shows; returns their texts.
+    Private Shared Function SayingYes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name.Contains("MessageBox")).ToList()
+                                    Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                    B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    ' The goods in stock of the warehouse are listed, all are checked, and a tag is made for each with its stock.
+    <Fact>
+    Public Sub TagsAreGeneratedForTheGoodsInStock()
+        Seed(False)
+        OnScreen("ايجاد برگ شمارش انبارگرداني",
+                 Sub(F)
+                     Dim G = CType(F, frmInvVerify_Generate)
+                     G.cmbInv.SelectedValue = CShort(74)
+                     G.Month_Renamed.SelectedIndex = 11
+                     Members.Invoke(G, "Month_Renamed_Leave", G.Month_Renamed, EventArgs.Empty)
+                     G.cmdShow.PerformClick()
+                     Assert.Equal({"ST1 5", "ST2 7"}, {G.fgList.TextMatrix(1, 2) & " " & G.fgList.TextMatrix(1, 5), G.fgList.TextMatrix(2, 2) & " " & G.fgList.TextMatrix(2, 5)})
+                     G.chkSelectAll.Checked = True
+                     Assert.Contains("تگها توليد شده اند", Dialogs.Answering(Sub() G.cmdTagGen.PerformClick()))
+                     Assert.Equal({"1 ST1 5", "2 ST2 7"}, Rows("Select TagNo, GoodCode, Stock"))
+                 End Sub)
+    End Sub
+
+    ' The count start date is written to the month's tags of the warehouse.
+    <Fact>
+    Public Sub CountStartDateIsSetForTheWarehouseAndMonth()
+        Seed(True)
+        OnScreen("زمان شروع انبار گرداني",
+                 Sub(F)
+                     Dim T = CType(F, frmInvVerify_time)
+                     T.DataCombo1.SelectedValue = CShort(74)
+                     T.Month_Renamed.SelectedIndex = 11
+                     T.mseToDate.Text = "1405/12/20"
+                     Assert.Contains("عمليات انجام شد ", Dialogs.Answering(Sub() T.okbutton.PerformClick()))
+                     Assert.Equal({"1405/12/20 " & DateConvert.DtoN("1405/12/20"), "1405/12/20 " & DateConvert.DtoN("1405/12/20")}, Rows("Select strToDate, ToDate"))
+                 End Sub)
+    End Sub
+
+    ' The first count typed for a tag is saved with its difference from stock (4 counted of 5: -1).
+    <Fact>
+    Public Sub FirstCountIsSavedWithItsDifference()
+        Seed(True, True)
+        OnScreen("ورود اطلاعات انبارگرداني",
+                 Sub(F)
+                     Dim C = CType(F, frmInvVerify_Ins2)
+                     C.cmbInvCode.SelectedValue = CShort(74)
+                     C.Month_Renamed.SelectedIndex = 11
+                     C.Command1.PerformClick()
+                     Assert.Equal({"ST1", "ST2"}, {C.fgList.TextMatrix(1, 2), C.fgList.TextMatrix(2, 2)})
+                     C.fgList.TextMatrix(1, 8) = "4"
+                     Members.Invoke(C, "fgList_AfterEdit", C.fgList, New C1.Win.C1FlexGrid.RowColEventArgs(1, 8))
+                     Assert.Contains("ثبت اطلاعات انجام شد", Dialogs.Answering(Sub() C.cmdPost.PerformClick()))
+                     Assert.Equal({"4 -1", " "}, Rows("Select FirstAmount, FirstFaulty"))
+                 End Sub)
+    End Sub
+
+    ' All tags of the warehouse and month are deleted once the user confirms.
+    <Fact>
+    Public Sub MonthsTagsAreDeleted()
+        Seed(True)
+        OnScreen("حذف تگ",
+                 Sub(F)
+                     Dim D = CType(F, frmDeltag)
+                     D.DataCombo1.SelectedValue = CShort(74)
+                     D.Month_Renamed.SelectedIndex = 11
+                     Assert.Equal({"آيا نسبت به حذف تگها مطمئن ميباشيد.", "عمليات حذف انجام شد."}, SayingYes(Sub() D.delButton.PerformClick()))
+                     Assert.Empty(Rows("Select TagNo"))
+                 End Sub)
+    End Sub
+End Class
