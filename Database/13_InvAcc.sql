@@ -208,15 +208,14 @@ RETURN (
     WHERE S.FinancYear = @FinancYear AND S.InvCode = @InvCode AND S.GoodCode LIKE @GoodCode
 )
 GO
--- Tags of a warehouse and month with the count in force (AmountMode 1-3; 0: not counted) (frmInvVerify_Ins2).
+-- Tags of a warehouse and month with the count open for entry (AmountMode 1-3: the next count while the last one differs from stock and from the one before) (frmInvVerify_Ins2).
 CREATE FUNCTION dbo.Inv_fnAmountMode (@FinancYear nvarchar(4), @Month int, @InvCode smallint)
 RETURNS TABLE
 AS
 RETURN (
     SELECT V.*, G.GoodName, B.batchDsc AS BatchDesc,
-        CASE WHEN V.FirstAmount IS NULL THEN 0
-             WHEN V.FirstAmount = V.Stock OR V.SecondAmount IS NULL THEN 1
-             WHEN V.SecondAmount = V.Stock OR V.SecondAmount = V.FirstAmount OR V.ThirdAmount IS NULL THEN 2
+        CASE WHEN V.FirstAmount IS NULL OR V.FirstAmount = V.Stock THEN 1
+             WHEN V.SecondAmount IS NULL OR V.SecondAmount = V.Stock OR V.SecondAmount = V.FirstAmount THEN 2
              ELSE 3 END AS AmountMode
     FROM I_InvVerify V
     INNER JOIN Good G ON G.GoodCode = V.GoodCode

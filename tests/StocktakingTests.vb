@@ -15,7 +15,8 @@ Public Class StocktakingTests
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Clean()
-                   SQLLib.ExecuteX("Insert Into Inventory (InvCode, InvName) Values (74, N'انبار شمارش')" &
+                   SQLLib.ExecuteX("Insert Into Inventory (InvCode, InvName, InvType) Values (74, N'انبار شمارش', 1)" &
+                                   " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 74, AllowFlag From I_UserTypeInvAllow Where InvCode = 1" &
                                    " If Not Exists (Select * From Good Where GoodCode = N'ST1') Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1')" &
                                    " If Not Exists (Select * From Good Where GoodCode = N'ST2') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'-1', 5)" &
@@ -27,7 +28,7 @@ Public Class StocktakingTests
     End Sub
 
     Private Shared Sub Clean()
-        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From Inventory Where InvCode = 74")
+        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From I_UserTypeInvAllow Where InvCode = 74 Delete From Inventory Where InvCode = 74")
     End Sub
 
     ' Opens the ribbon button's screen, runs Check on it, then removes warehouse 74.
@@ -74,7 +75,7 @@ Public Class StocktakingTests
                      Members.Invoke(G, "Month_Renamed_Leave", G.Month_Renamed, EventArgs.Empty)
                      G.cmdShow.PerformClick()
                      Assert.Equal({"ST1 5", "ST2 7"}, {G.fgList.TextMatrix(1, 2) & " " & G.fgList.TextMatrix(1, 5), G.fgList.TextMatrix(2, 2) & " " & G.fgList.TextMatrix(2, 5)})
-                     G.chkSelectAll.Checked = True
+                     G.chkSelectAll.CheckState = CheckState.Checked
                      Assert.Contains("تگها توليد شده اند", Dialogs.Answering(Sub() G.cmdTagGen.PerformClick()))
                      Assert.Equal({"1 ST1 5", "2 ST2 7"}, Rows("Select TagNo, GoodCode, Stock"))
                  End Sub)
@@ -95,7 +96,7 @@ Public Class StocktakingTests
                  End Sub)
     End Sub
 
-    ' The first count typed for a tag is saved with its difference from stock (4 counted of 5: -1).
+    ' The first count typed for a tag is saved with its difference from stock (4 counted of 5: -1), which opens the tag's second count.
     <Fact>
     Public Sub FirstCountIsSavedWithItsDifference()
         Seed(True, True)
@@ -104,12 +105,14 @@ Public Class StocktakingTests
                      Dim C = CType(F, frmInvVerify_Ins2)
                      C.cmbInvCode.SelectedValue = CShort(74)
                      C.Month_Renamed.SelectedIndex = 11
+                     C.ToggleSwitch1.IsOn = True
                      C.Command1.PerformClick()
                      Assert.Equal({"ST1", "ST2"}, {C.fgList.TextMatrix(1, 2), C.fgList.TextMatrix(2, 2)})
                      C.fgList.TextMatrix(1, 8) = "4"
                      Members.Invoke(C, "fgList_AfterEdit", C.fgList, New C1.Win.C1FlexGrid.RowColEventArgs(1, 8))
                      Assert.Contains("ثبت اطلاعات انجام شد", Dialogs.Answering(Sub() C.cmdPost.PerformClick()))
                      Assert.Equal({"4 -1", " "}, Rows("Select FirstAmount, FirstFaulty"))
+                     Assert.Equal(Color.PaleGreen, C.fgList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, 1, 9))
                  End Sub)
     End Sub
 
