@@ -28,7 +28,7 @@ Public Class StocktakingTests
     End Sub
 
     Private Shared Sub Clean()
-        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From I_UserTypeInvAllow Where InvCode = 74 Delete From Inventory Where InvCode = 74")
+        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From GoodRecDlv Where InvCode = 74 Delete From GoodRecDlvH Where InvCode = 74 Delete From I_UserTypeInvAllow Where InvCode = 74 Delete From Inventory Where InvCode = 74")
     End Sub
 
     ' Opens the ribbon button's screen, runs Check on it, then removes warehouse 74.
@@ -127,6 +127,23 @@ Public Class StocktakingTests
                      D.Month_Renamed.SelectedIndex = 11
                      Assert.Equal({"آيا نسبت به حذف تگها مطمئن ميباشيد.", "عمليات حذف انجام شد."}, SayingYes(Sub() D.delButton.PerformClick()))
                      Assert.Empty(Rows("Select TagNo"))
+                 End Sub)
+    End Sub
+
+    ' The receipt the count made for tag 1 is deleted and the tag freed.
+    <Fact>
+    Public Sub CountReceiptIsDeleted()
+        Seed(True, True)
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate) Values (1, N'" & Year & "', 74, 97401, 101, " & DateConvert.DtoN("1405/12/20") & ")" &
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97401, N'ST1', 1 From GoodRecDlvH Where InvCode = 74" &
+                                     " Update I_InvVerify Set VfyRDType = 1, VfyRDNo = 97401 Where InvCode = 74 And TagNo = 1"))
+        OnScreen("حذف رسيد/تحويل انبارگرداني",
+                 Sub(F)
+                     Dim D = CType(F, frmInvVerify_DelRecDlv)
+                     D.DataCombo1.SelectedValue = CShort(74)
+                     Assert.Equal({"آيا مطمئن به حذف هستيد ؟", "عمليات حذف  انحام شد "}, SayingYes(Sub() D.cmdOk.PerformClick()))
+                     Assert.Equal({"1 ", "2 "}, Rows("Select TagNo, VfyRDNo"))
+                     Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where InvCode = 74")))
                  End Sub)
     End Sub
 End Class
