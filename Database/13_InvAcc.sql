@@ -196,7 +196,7 @@ CREATE FUNCTION dbo.Inv_fnINVVerify (@FinancYear nvarchar(4), @Month int, @InvCo
 RETURNS TABLE
 AS
 RETURN (
-    SELECT S.FinancYear, S.InvCode, S.GoodCode, G.GoodName, G.CountUnit, B.batchDsc AS batchdesc, S.BatchNo, S.BatchYear, S.Stock,
+    SELECT S.FinancYear, S.InvCode, S.GoodCode, G.GoodName, G.CountUnit, B.batchDsc AS batchdesc, S.BatchNo, CASE WHEN G.BatchFlag = 1 THEN S.BatchYear ELSE N'-1' END AS BatchYear, S.Stock,
         CASE WHEN V.TagNo IS NULL THEN 0 ELSE 1 END AS CountFlag, G.StandardFee, G.SaleFee, G.AvgFee, G.Fee2, G.Fee3,
         S.Stock * G.StandardFee AS StockStandardFee, S.Stock * G.SaleFee AS StockSaleFee, S.Stock * G.AvgFee AS StockAvgFee,
         S.Stock * G.Fee2 AS StockFee2, S.Stock * G.Fee3 AS StockFee3, V.VfyRDType AS RDUse, V.TagNo, V.AttenFlag, V.SerialNoBatch
@@ -223,15 +223,17 @@ RETURN (
     WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode
 )
 GO
--- Deletes the receipts/deliveries the count of a warehouse and month made and frees its tags (frmInvVerify_DelRecDlv).
+-- Deletes the receipts/deliveries the count of a warehouse and month made (their stock taken back) and frees its tags (frmInvVerify_DelRecDlv).
 CREATE PROCEDURE I_spInvVerifyRDDelete @FinancYear nvarchar(4), @Month int, @InvCode smallint
 AS
 BEGIN
+    DECLARE @T smallint, @N int
     SET @FinancYear = LTRIM(RTRIM(@FinancYear))
-    DELETE FROM GoodRecDlv WHERE InvCode = @InvCode AND FinancYear = @FinancYear AND EXISTS (SELECT 1 FROM I_InvVerify V
-        WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode AND V.VfyRDType = GoodRecDlv.RDType AND V.VfyRDNo = GoodRecDlv.RDNo)
-    DELETE FROM GoodRecDlvH WHERE InvCode = @InvCode AND FinancYear = @FinancYear AND EXISTS (SELECT 1 FROM I_InvVerify V
-        WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode AND V.VfyRDType = GoodRecDlvH.RDType AND V.VfyRDNo = GoodRecDlvH.RDNo)
-    UPDATE I_InvVerify SET VfyRDType = NULL, VfyRDNo = NULL WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode
+    WHILE EXISTS (SELECT 1 FROM I_InvVerify WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDNo IS NOT NULL)
+    BEGIN
+        SELECT TOP 1 @T = VfyRDType, @N = VfyRDNo FROM I_InvVerify WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDNo IS NOT NULL
+        EXEC I_spDeleteRecDlv @FinancYear, @T, @InvCode, @N
+        UPDATE I_InvVerify SET VfyRDType = NULL, VfyRDNo = NULL WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDType = @T AND VfyRDNo = @N
+    END
 END
 GO

@@ -19,8 +19,8 @@ Public Class StocktakingTests
                                    " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 74, AllowFlag From I_UserTypeInvAllow Where InvCode = 1" &
                                    " If Not Exists (Select * From Good Where GoodCode = N'ST1') Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1')" &
                                    " If Not Exists (Select * From Good Where GoodCode = N'ST2') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
-                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'-1', 5)" &
-                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'-1', 7)")
+                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'" & Year & "', 5)" &
+                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'" & Year & "', 7)")
                    If Tagged Then SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Values (N'" & Year & "', 12, 74, 1, N'ST1', N'-1', 1, 5, " &
                                                   If(Dated, DateConvert.DtoN("1405/12/20") & ", N'1405/12/20'", "Null, Null") & ")" &
                                                   " Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Select FinancYear, 12, 74, 2, N'ST2', N'-1', 2, 7, ToDate, strToDate From I_InvVerify Where InvCode = 74 And TagNo = 1")
@@ -130,7 +130,7 @@ Public Class StocktakingTests
                  End Sub)
     End Sub
 
-    ' The receipt the count made for tag 1 is deleted and the tag freed.
+    ' The receipt of 1 the count made for tag 1 is deleted, its stock taken back (5 to 4), and the tag freed.
     <Fact>
     Public Sub CountReceiptIsDeleted()
         Seed(True, True)
@@ -143,7 +143,7 @@ Public Class StocktakingTests
                      D.DataCombo1.SelectedValue = CShort(74)
                      Assert.Equal({"آيا مطمئن به حذف هستيد ؟", "عمليات حذف  انحام شد "}, SayingYes(Sub() D.cmdOk.PerformClick()))
                      Assert.Equal({"1 ", "2 "}, Rows("Select TagNo, VfyRDNo"))
-                     Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where InvCode = 74")))
+                     Assert.Equal({0, 4}, {CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where InvCode = 74")), CInt(TestDb.Scalar("Select Stock From GoodStock Where InvCode = 74 And GoodCode = N'ST1'"))})
                  End Sub)
     End Sub
 End Class
