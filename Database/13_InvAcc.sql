@@ -177,7 +177,7 @@ CREATE TABLE I_InvVerify (
     AttenFlag bit NOT NULL DEFAULT 0,
     SerialNoBatch int NULL,
     Stock float NULL,
-    CountFlag bit NULL,
+    CountFlag bit NULL DEFAULT 1,
     ToDate int NULL,
     strToDate nvarchar(10) NULL,
     FirstAmount float NULL,
@@ -236,4 +236,23 @@ BEGIN
         UPDATE I_InvVerify SET VfyRDType = NULL, VfyRDNo = NULL WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDType = @T AND VfyRDNo = @N
     END
 END
+GO
+-- Count tags with their good's name, unit and category (frmInvVerify_Ins_single).
+CREATE VIEW I_vwInvVerify
+AS
+SELECT V.*, G.GoodName, G.CountUnit, G.CatCode
+FROM I_InvVerify V
+INNER JOIN Good G ON G.GoodCode = V.GoodCode
+GO
+-- Stock per warehouse and good from the vouchers of a year up to a day number (receipts add, deliveries take).
+CREATE FUNCTION dbo.I_toDateStock (@FinancYear nvarchar(4), @ToDate int)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT H.InvCode, D.GoodCode, SUM(CASE WHEN H.RDType = 1 THEN D.Amount ELSE -D.Amount END) AS Stock
+    FROM GoodRecDlvH H
+    INNER JOIN GoodRecDlv D ON D.idRD = H.idRD
+    WHERE H.FinancYear = @FinancYear AND H.RDDate <= @ToDate
+    GROUP BY H.InvCode, D.GoodCode
+)
 GO

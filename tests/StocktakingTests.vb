@@ -146,4 +146,27 @@ Public Class StocktakingTests
                      Assert.Equal({0, 4}, {CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where InvCode = 74")), CInt(TestDb.Scalar("Select Stock From GoodStock Where InvCode = 74 And GoodCode = N'ST1'"))})
                  End Sub)
     End Sub
+
+    ' The month's tags load with the stock of the vouchers up to their date; a tag typed in is found and its count taken.
+    <Fact>
+    Public Sub SingleTagIsFoundForItsCount()
+        Seed(True, True)
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate) Values (1, N'" & Year & "', 74, 97402, 101, " & DateConvert.DtoN("1405/12/01") & ")" &
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97402, N'ST2', 6 From GoodRecDlvH Where InvCode = 74" &
+                                     " Update Good Set CountUnit = N'عدد', CatCode = (Select Min(CatCode) From GoodCategory Where catType = 1) Where GoodCode = N'ST2'"))
+        OnScreen("ورود اطلاعات انبارگرداني-تك ركورد",
+                 Sub(F)
+                     Dim S = CType(F, frmInvVerify_Ins_single)
+                     S.dcmInvCode.SelectedValue = CShort(74)
+                     S.GoodCategory.SelectedValue = TestDb.Scalar("Select CatCode From Good Where GoodCode = N'ST2'")
+                     Assert.Empty(Dialogs.Answering(Sub()
+                                                        S.Command1.PerformClick()
+                                                        S.txtTagNo.Text = "2"
+                                                        Members.Invoke(S, "txtTagNo_KeyDown", S.txtTagNo, New KeyEventArgs(Keys.Enter))
+                                                        S.txtFirstCount.Text = "6"
+                                                        Members.Invoke(S, "txtFirstCount_KeyDown", S.txtFirstCount, New KeyEventArgs(Keys.Enter))
+                                                    End Sub))
+                     Assert.Equal({"ST2", "7", "6", "6"}, {S.txtGoodCode.Text, S.txtStock.Text, CStr(S.adcInvVerifySource.Current("Stock1")), CStr(S.adcInvVerifySource.Current("FirstAmount"))})
+                 End Sub)
+    End Sub
 End Class

@@ -186,6 +186,7 @@ Friend Class frmInvVerify_Ins_single
 		txtFinancYear.Text = Pub1.objYear.Financyear
 
 		GoodCategory.DataSource = UseX("GoodCategory", "catType = 1", Nothing, "", 0, 200, False, 3600)
+		dcmInvCode.DataSource = UseX("InventoryI")
 
 		' This selects the twelfth month by default.
 		Month_Renamed.SelectedIndex = 11
