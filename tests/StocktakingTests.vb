@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' Stocktaking (013_InvAcc) from frmMain's ribbon, on warehouse 74 of its own (goods ST1 with stock 5, ST2 with 7), removed after each test.
+' Stocktaking (013_InvAcc) from frmMain's ribbon, on warehouse 74 and goods ST1 (stock 5) and ST2 (stock 7) of its own, removed after each test.
 Public Class StocktakingTests
     Private Shared ReadOnly Property Year As String
         Get
@@ -17,8 +17,7 @@ Public Class StocktakingTests
                    Clean()
                    SQLLib.ExecuteX("Insert Into Inventory (InvCode, InvName, InvType) Values (74, N'انبار شمارش', 1)" &
                                    " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 74, AllowFlag From I_UserTypeInvAllow Where InvCode = 1" &
-                                   " If Not Exists (Select * From Good Where GoodCode = N'ST1') Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1')" &
-                                   " If Not Exists (Select * From Good Where GoodCode = N'ST2') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
+                                   " Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'" & Year & "', 5)" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'" & Year & "', 7)")
                    If Tagged Then SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Values (N'" & Year & "', 12, 74, 1, N'ST1', N'-1', 1, 5, " &
@@ -28,7 +27,7 @@ Public Class StocktakingTests
     End Sub
 
     Private Shared Sub Clean()
-        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From GoodRecDlv Where InvCode = 74 Delete From GoodRecDlvH Where InvCode = 74 Delete From I_UserTypeInvAllow Where InvCode = 74 Delete From Inventory Where InvCode = 74")
+        SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 74 Delete From GoodStock Where InvCode = 74 Delete From GoodRecDlv Where InvCode = 74 Delete From GoodRecDlvH Where InvCode = 74 Delete From I_UserTypeInvAllow Where InvCode = 74 Delete From Inventory Where InvCode = 74 Delete From Good Where GoodCode In (N'ST1', N'ST2')")
     End Sub
 
     ' Opens the ribbon button's screen, runs Check on it, then removes warehouse 74.
