@@ -164,3 +164,95 @@ BEGIN
     RETURN @R
 END
 GO
+-- 013 stocktaking
+-- Count tags of a warehouse and month: the goods counted, their stock, the 1st-3rd counts, and the receipt/delivery a count made (VfyRDType/VfyRDNo).
+CREATE TABLE I_InvVerify (
+    FinancYear nvarchar(4) NOT NULL,
+    [Month] int NOT NULL,
+    InvCode smallint NOT NULL,
+    TagNo int NOT NULL,
+    GoodCode nvarchar(30) NULL,
+    BatchNo int NULL,
+    BatchYear nvarchar(4) NULL,
+    AttenFlag bit NOT NULL DEFAULT 0,
+    SerialNoBatch int NULL,
+    Stock float NULL,
+    CountFlag bit NULL DEFAULT 1,
+    ToDate int NULL,
+    strToDate nvarchar(10) NULL,
+    FirstAmount float NULL,
+    SecondAmount float NULL,
+    ThirdAmount float NULL,
+    FirstFaulty float NULL,
+    SecondFaulty float NULL,
+    ThirdFaulty float NULL,
+    VfyRDType smallint NULL,
+    VfyRDNo int NULL,
+    PRIMARY KEY (FinancYear, [Month], InvCode, TagNo)
+)
+GO
+-- Goods in stock of a warehouse with the tag each already has for the month (frmInvVerify_Generate).
+CREATE FUNCTION dbo.Inv_fnINVVerify (@FinancYear nvarchar(4), @Month int, @InvCode smallint, @GoodCode nvarchar(30))
+RETURNS TABLE
+AS
+RETURN (
+    SELECT S.FinancYear, S.InvCode, S.GoodCode, G.GoodName, G.CountUnit, B.batchDsc AS batchdesc, S.BatchNo, CASE WHEN G.BatchFlag = 1 THEN S.BatchYear ELSE N'-1' END AS BatchYear, S.Stock,
+        CASE WHEN V.TagNo IS NULL THEN 0 ELSE 1 END AS CountFlag, G.StandardFee, G.SaleFee, G.AvgFee, G.Fee2, G.Fee3,
+        S.Stock * G.StandardFee AS StockStandardFee, S.Stock * G.SaleFee AS StockSaleFee, S.Stock * G.AvgFee AS StockAvgFee,
+        S.Stock * G.Fee2 AS StockFee2, S.Stock * G.Fee3 AS StockFee3, V.VfyRDType AS RDUse, V.TagNo, V.AttenFlag, V.SerialNoBatch
+    FROM GoodStock S
+    INNER JOIN Good G ON G.GoodCode = S.GoodCode
+    LEFT JOIN G_GoodBatch B ON B.FinancYear = S.BatchYear AND B.GoodCode = S.GoodCode AND B.BatchNo = S.BatchNo
+    LEFT JOIN I_InvVerify V ON V.FinancYear = S.FinancYear AND V.[Month] = @Month AND V.InvCode = S.InvCode AND V.GoodCode = S.GoodCode
+        AND ISNULL(V.BatchNo, 0) = S.BatchNo
+    WHERE S.FinancYear = @FinancYear AND S.InvCode = @InvCode AND S.GoodCode LIKE @GoodCode
+)
+GO
+-- Tags of a warehouse and month with the count open for entry (AmountMode 1-3: the next count while the last one differs from stock and from the one before) (frmInvVerify_Ins2).
+CREATE FUNCTION dbo.Inv_fnAmountMode (@FinancYear nvarchar(4), @Month int, @InvCode smallint)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT V.*, G.GoodName, B.batchDsc AS BatchDesc,
+        CASE WHEN V.FirstAmount IS NULL OR V.FirstAmount = V.Stock THEN 1
+             WHEN V.SecondAmount IS NULL OR V.SecondAmount = V.Stock OR V.SecondAmount = V.FirstAmount THEN 2
+             ELSE 3 END AS AmountMode
+    FROM I_InvVerify V
+    INNER JOIN Good G ON G.GoodCode = V.GoodCode
+    LEFT JOIN G_GoodBatch B ON B.FinancYear = V.BatchYear AND B.GoodCode = V.GoodCode AND B.BatchNo = V.BatchNo
+    WHERE V.FinancYear = @FinancYear AND V.[Month] = @Month AND V.InvCode = @InvCode
+)
+GO
+-- Deletes the receipts/deliveries the count of a warehouse and month made (their stock taken back) and frees its tags (frmInvVerify_DelRecDlv).
+CREATE PROCEDURE I_spInvVerifyRDDelete @FinancYear nvarchar(4), @Month int, @InvCode smallint
+AS
+BEGIN
+    DECLARE @T smallint, @N int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    WHILE EXISTS (SELECT 1 FROM I_InvVerify WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDNo IS NOT NULL)
+    BEGIN
+        SELECT TOP 1 @T = VfyRDType, @N = VfyRDNo FROM I_InvVerify WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDNo IS NOT NULL
+        EXEC I_spDeleteRecDlv @FinancYear, @T, @InvCode, @N
+        UPDATE I_InvVerify SET VfyRDType = NULL, VfyRDNo = NULL WHERE FinancYear = @FinancYear AND [Month] = @Month AND InvCode = @InvCode AND VfyRDType = @T AND VfyRDNo = @N
+    END
+END
+GO
+-- Count tags with their good's name, unit and category (frmInvVerify_Ins_single).
+CREATE VIEW I_vwInvVerify
+AS
+SELECT V.*, G.GoodName, G.CountUnit, G.CatCode
+FROM I_InvVerify V
+INNER JOIN Good G ON G.GoodCode = V.GoodCode
+GO
+-- Stock per warehouse and good from the vouchers of a year up to a day number (receipts add, deliveries take).
+CREATE FUNCTION dbo.I_toDateStock (@FinancYear nvarchar(4), @ToDate int)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT H.InvCode, D.GoodCode, SUM(CASE WHEN H.RDType = 1 THEN D.Amount ELSE -D.Amount END) AS Stock
+    FROM GoodRecDlvH H
+    INNER JOIN GoodRecDlv D ON D.idRD = H.idRD
+    WHERE H.FinancYear = @FinancYear AND H.RDDate <= @ToDate
+    GROUP BY H.InvCode, D.GoodCode
+)
+GO
