@@ -302,6 +302,8 @@ class Engine
 
     void RunBatchCore(string sql, Frame f, Output o)
     {
+        sql = System.Text.RegularExpressions.Regex.Replace(sql, @"CREATE\s+TYPE\s+(?:dbo\.)?(\w+)\s+AS\s+TABLE", "CREATE TABLE __type_$1", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+        sql = System.Text.RegularExpressions.Regex.Replace(sql, @"\bOPTION\s*\(\s*(RECOMPILE|MAXDOP\s+\d+)\s*\)", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
         var ts = Lexer.Lex(sql);
         List<Stmt> stmts;
         try { stmts = new Parser(ts).Block(true); }
@@ -348,10 +350,22 @@ class Engine
                 case "sp_unprepare": return new();
             }
             foreach (var p in ps) if (p.Name != "" && !p.Name.StartsWith("@")) p.Name = "@" + p.Name;
+            var tvps = new Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+            foreach (var p in ps.Where(p => p.Value is Tvp))
+            {
+                var tv = (Tvp)p.Value; string tn = "tvp_" + (++tempSeq); p.Value = null; tvps[p.Name] = tn;
+                Exec($"CREATE TEMP TABLE {Translator.Quote(tn)} AS SELECT * FROM {Translator.Quote("__type_" + tv.Type)} WHERE 0");
+                foreach (var row in tv.Rows)
+                {
+                    using var c = cn.CreateCommand(); c.CommandText = $"INSERT INTO temp.{Translator.Quote(tn)} VALUES ({string.Join(",", row.Select((_, i) => "$p" + i))})";
+                    for (int i = 0; i < row.Length; i++) c.Parameters.AddWithValue("$p" + i, row[i] ?? DBNull.Value);
+                    c.ExecuteNonQuery();
+                }
+            }
             var args = ps.Select(p => (p.Name, p.Value, p.Output)).ToList();
             var outVals = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             frame = f; output = o;
-            status = CallProc(name, args.Select(a => (a.Name, a.Value, a.Output)).ToList(), outVals, o);
+            status = CallProc(name, args.Select(a => (a.Name, a.Value, a.Output)).ToList(), outVals, o, tvps);
             return outVals.ToDictionary(k => k.Key.ToLowerInvariant(), k => k.Value);
         }
         catch (Exception e) when (e is not CancelledException) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
@@ -809,12 +823,13 @@ class Engine
         return f;
     }
 
-    int CallProc(string name, List<(string name, object value, bool output)> args, Dictionary<string, object> outs, Output o)
+    int CallProc(string name, List<(string name, object value, bool output)> args, Dictionary<string, object> outs, Output o, Dictionary<string, string> tvps = null)
     {
         var r = GetRoutine(name);
         if (r == null || r.Kind != "P") throw new SqlError(2812, $"Could not find stored procedure '{name}'.");
         var named = args.Where(a => a.name != "").ToDictionary(a => a.name, a => a.value, StringComparer.OrdinalIgnoreCase);
         var f = NewFrame(r, args.Where(a => a.name == "").Select(a => (a.value, false)).ToList(), named);
+        if (tvps != null) foreach (var tv in tvps) f.TableVars[tv.Key] = tv.Value;
         var keep = frame; bool keepNc = noCount; frame = f; o.Depth++;
         try
         {

@@ -146,6 +146,8 @@ class TdsReader
     public void SkipAllHeaders() { if (B.Length - P >= 4) { uint n = BitConverter.ToUInt32(B, P); if (n >= 4 && n <= B.Length - P) P += (int)n; } }
 }
 
+class Tvp { public string Type; public List<object[]> Rows = new(); }
+
 class RpcParam
 {
     public string Name = "";
@@ -506,10 +508,27 @@ class TdsSession
                     var b = r.Bytes((int)n); v = t == 0x22 ? b : enc.GetString(b); break;
                 }
             case 0xF1: { if (r.U8() != 0) { r.BVar(); r.BVar(); r.Uni(r.U16()); } var b = Plp(r); c.Type = CT.NVarChar; c.Max = true; if (b != null) v = Encoding.Unicode.GetString(b); break; }
+            case 0xF3: v = Tvp(r); break;
             default: throw new Exception("Unsupported parameter type 0x" + t.ToString("X2"));
         }
         p.Value = v;
         return p;
+    }
+    // A table-valued parameter: type name, column type infos, then rows of values read as unnamed parameters of those types.
+    Tvp Tvp(TdsReader r)
+    {
+        r.BVar(); r.BVar(); var tv = new Tvp { Type = r.BVar() }; var infos = new List<byte[]>();
+        int n = r.U16(); if (n == 0xFFFF) n = 0;
+        for (int i = 0; i < n; i++)
+        {
+            r.U32(); r.U16(); int t = r.B[r.P];
+            int len = t is 0x26 or 0x68 or 0x6D or 0x6E or 0x6F or 0x24 or 0x29 or 0x2A or 0x2B ? 2 : t is 0x6A or 0x6C ? 4 : t is 0xE7 or 0xEF or 0xA7 or 0xAF ? 8 : t is 0xA5 or 0xAD ? 3 : 1;
+            infos.Add(r.Bytes(len)); r.BVar();
+        }
+        for (int k; (k = r.U8()) != 0;) { int c = r.U16(); r.Bytes(c * (k == 0x10 ? 3 : 2)); }
+        while (r.U8() == 1)
+            tv.Rows.Add(infos.Select(ti => { var sub = new TdsReader(new byte[] { 0, 0 }.Concat(ti).Concat(r.B.Skip(r.P)).ToArray()); var v = ReadParam(sub).Value; r.P += sub.P - 2 - ti.Length; return v; }).ToArray());
+        return tv;
     }
     static byte[] ReadLen16(TdsReader r) { int n = r.U16(); return n == 0xFFFF ? null : r.Bytes(n); }
     static byte[] Plp(TdsReader r)
