@@ -62,6 +62,7 @@ CREATE TABLE GRDBHeader (
     Description nvarchar(500) NULL,
     Margin float NULL,
     CompFlag bit NOT NULL DEFAULT 0,
+    BaseNo int NULL,
     UNIQUE (TypeNo, FinancYear, RDBaseNo)
 )
 GO
@@ -114,7 +115,7 @@ AS
 SELECT B.Id AS BaseId, H.idGRDB, H.idGRDB AS BaseIdGRDB, B.TypeNo, dbo.G_fnBaseTypeDsc(B.TypeNo) AS TypeDsc, B.FinancYear, B.RDBaseNo, H.InvCode, H.DetailCode1, H.DetailCode2,
        H.BaseDate, H.StrDate, H.CompFlag, dbo.G_fnBaseItemComp(B.Id) AS CompAmount,
        B.ItemRow, B.GoodCode, G.GoodName, B.Amount, B.SecondAmount, B.Fee, B.ItemDesc1, B.ItemDesc2, B.ItemDesc5, B.RowDesc,
-       H.Description, H.TGCode, B.BatchYear, B.BatchNo, dbo.G_fnBaseItemComp(B.Id) AS CompeletedAmount,
+       H.Description, H.TGCode, H.BaseNo, B.BatchYear, B.BatchNo, dbo.G_fnBaseItemComp(B.Id) AS CompeletedAmount,
        CASE WHEN dbo.G_fnBaseItemComp(B.Id) > ISNULL(B.Amount, 0) THEN dbo.G_fnBaseItemComp(B.Id) - ISNULL(B.Amount, 0) ELSE 0 END AS CompOverAmount,
        ISNULL(dbo.G_fnBaseTypeCompUpdate(B.TypeNo), 0) AS CompleteAmountUpdateFlag
 FROM GoodRDBase B

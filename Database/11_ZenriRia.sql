@@ -396,3 +396,186 @@ CREATE TABLE S_FactTax (
     PRIMARY KEY (TypeNo, FinancYear, FactNo)
 )
 GO
+-- 011 sales orders
+-- Table types of the order screens: basket lines (FrmOrderEntry) and chosen prize details.
+CREATE TYPE dbo.OrderTable AS TABLE (ProductID nvarchar(30) NOT NULL, ProdQty decimal(18, 3) NULL, ProdPrice decimal(18, 2) NULL)
+GO
+CREATE TYPE dbo.PrizeDetailID AS TABLE (PrizeDetailID int NOT NULL)
+GO
+-- Prizes of a promotion condition's level (PrizeType 1 line prize, taken always; 2/3 chosen) and their details: a good with a quantity
+-- (PrizeQtyType 0 fixed, 1 percent of the basket quantity), an amount or percent of the basket value, and payment days.
+CREATE TABLE S_PromotionPrizeHeader (
+    PrizeID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ConditionID int NOT NULL,
+    LevelID int NULL,
+    PrizeType int NULL
+)
+GO
+CREATE TABLE S_PromotionPrizeDetails (
+    PrizeDetailID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PrizeID int NOT NULL,
+    GoodCode nvarchar(30) NULL,
+    PrizeQty float NULL, PrizeQtyType int NULL, PrizeQtySupplier float NULL,
+    PrizeAmount float NULL, PrizeAmountSupplier float NULL,
+    PrizePercent float NULL, PrizePercentSupplier float NULL,
+    PrizePaymentDay int NULL, PrizePaymentDaySupplier int NULL, PrizePaymenttype int NULL,
+    PrizeDefault int NULL
+)
+GO
+-- Prize details of the promotions active on @Date, beside each good of their condition's basket and the quantity the condition asks for.
+CREATE FUNCTION dbo.S_Fn_ActivePrizes (@Date nvarchar(10))
+RETURNS TABLE
+AS
+RETURN (
+    SELECT h.PromotionID, c.ConditionID, c.LevelID, ph.PrizeType, ph.PrizeID, d.PrizeDetailID, d.GoodCode, d.PrizeQty, d.PrizeQtyType,
+           d.PrizeAmount, d.PrizePercent, d.PrizePaymentDay, ISNULL(c.Amount, 0) AS CondAmount, b.GoodCode AS BasketGood
+    FROM S_PromotionHeader h JOIN S_PromotionConditions c ON c.PromotionID = h.PromotionID
+    JOIN S_PromotionConditionBasket b ON b.ConditionID = c.ConditionID
+    JOIN S_PromotionPrizeHeader ph ON ph.ConditionID = c.ConditionID AND ISNULL(ph.LevelID, 0) = ISNULL(c.LevelID, 0)
+    JOIN S_PromotionPrizeDetails d ON d.PrizeID = ph.PrizeID
+    WHERE @Date BETWEEN h.StartDate AND h.EndDate AND h.PromotionStatus = 1 AND ISNULL(c.ConStatus, 0) = 0
+)
+GO
+-- The prizes an order earns on @Date: per prize detail whose condition's basket goods the order holds at least CondAmount of.
+CREATE FUNCTION dbo.S_Fn_OrderPrizes (@idGRDB int, @Date nvarchar(10))
+RETURNS TABLE
+AS
+RETURN (
+    SELECT p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName,
+           CASE WHEN ISNULL(p.PrizeQtyType, 0) = 0 THEN ISNULL(p.PrizeQty, 0) ELSE SUM(b.Amount) * ISNULL(p.PrizeQty, 0) / 100 END AS ProQty,
+           ISNULL(p.PrizeAmount, 0) + SUM(b.Amount * b.Fee) * ISNULL(p.PrizePercent, 0) / 100 AS ProAmount, ISNULL(p.PrizePaymentDay, 0) AS ProPayment
+    FROM dbo.S_Fn_ActivePrizes(@Date) p
+    JOIN GoodRDBase b ON b.GoodCode = p.BasketGood
+    JOIN GRDBHeader h ON h.TypeNo = b.TypeNo AND h.FinancYear = b.FinancYear AND h.RDBaseNo = b.RDBaseNo AND h.idGRDB = @idGRDB
+    LEFT JOIN Good g ON g.GoodCode = p.GoodCode
+    GROUP BY p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName, p.PrizeQty, p.PrizeQtyType, p.PrizeAmount, p.PrizePercent, p.PrizePaymentDay, p.CondAmount
+    HAVING SUM(b.Amount) >= p.CondAmount
+)
+GO
+-- FrmOrderEntry: the prizes a basket (@tblorder) earns on @orderdate, as S_Fn_OrderPrizes does for a saved order.
+CREATE PROCEDURE dbo.S_Get_SalesPromotion @tblorder dbo.OrderTable READONLY, @orderdate nvarchar(10), @dtPrize dbo.PrizeDetailID READONLY, @InvCode int, @CustomerID int
+AS
+BEGIN
+    SELECT p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName,
+           CASE WHEN ISNULL(p.PrizeQtyType, 0) = 0 THEN ISNULL(p.PrizeQty, 0) ELSE SUM(o.ProdQty) * ISNULL(p.PrizeQty, 0) / 100 END AS ProQty,
+           ISNULL(p.PrizeAmount, 0) + SUM(o.ProdQty * o.ProdPrice) * ISNULL(p.PrizePercent, 0) / 100 AS ProAmount, ISNULL(p.PrizePaymentDay, 0) AS ProPayment
+    FROM dbo.S_Fn_ActivePrizes(@orderdate) p
+    JOIN @tblorder o ON o.ProductID = p.BasketGood
+    LEFT JOIN Good g ON g.GoodCode = p.GoodCode
+    WHERE ISNULL((SELECT TOP 1 x.OpStatus FROM S_CustomerDenyToPromotion x WHERE x.CustomerID = @CustomerID ORDER BY x.RegID DESC), 0) <> 1
+    GROUP BY p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName, p.PrizeQty, p.PrizeQtyType, p.PrizeAmount, p.PrizePercent, p.PrizePaymentDay, p.CondAmount
+    HAVING SUM(o.ProdQty) >= p.CondAmount
+END
+GO
+-- FrmSalesManager: the prizes approved order @IdGrdb earns on its date, to choose from when its invoice is issued.
+CREATE PROCEDURE dbo.S_Get_SalesPromotionInFactor @IdGrdb int
+AS
+BEGIN
+    SELECT * FROM dbo.S_Fn_OrderPrizes(@IdGrdb, (SELECT StrDate FROM GRDBHeader WHERE idGRDB = @IdGrdb))
+END
+GO
+-- Writes order @id's lines (@tblorder) and the prizes chosen of what it earns (@dtPrize) to GoodRDBase and S_SalesPromotion.
+CREATE PROCEDURE dbo.S_Set_OrderLines @id int, @tblorder dbo.OrderTable READONLY, @dtPrize dbo.PrizeDetailID READONLY
+AS
+BEGIN
+    DECLARE @FinancYear nvarchar(4), @RDBaseNo int, @StrDate nvarchar(10)
+    SELECT @FinancYear = FinancYear, @RDBaseNo = RDBaseNo, @StrDate = StrDate FROM GRDBHeader WHERE idGRDB = @id
+    DELETE FROM GoodRDBase WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo
+    DELETE FROM S_SalesPromotion WHERE OrderID = @id
+    INSERT INTO GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, Fee)
+    SELECT 1805, @FinancYear, @RDBaseNo, (SELECT COUNT(*) FROM @tblorder x WHERE x.ProductID <= o.ProductID), o.ProductID, o.ProdQty, o.ProdPrice
+    FROM @tblorder o WHERE o.ProdQty > 0
+    INSERT INTO S_SalesPromotion (OrderID, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID)
+    SELECT @id, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID
+    FROM dbo.S_Fn_OrderPrizes(@id, @StrDate) WHERE PrizeDetailID IN (SELECT PrizeDetailID FROM @dtPrize)
+END
+GO
+-- FrmOrderEntry: saves a new customer order (request TypeNo 1805) dated today. @OK 1 saved; 0 with @ErrorMessage.
+CREATE PROCEDURE dbo.S_Ins_Order @tblorder dbo.OrderTable READONLY, @InvCode int, @CustomerID int, @OK int OUTPUT, @VisitorID int,
+    @dtPrize dbo.PrizeDetailID READONLY, @ErrorMessage nvarchar(300) OUTPUT, @Desc nvarchar(500), @TGCode nvarchar(10)
+AS
+BEGIN
+    DECLARE @StrDate nvarchar(10) = dbo.SDate(GETDATE()), @FinancYear nvarchar(4), @RDBaseNo int, @id int
+    SET @OK = 0
+    IF NOT EXISTS (SELECT 1 FROM @tblorder WHERE ProdQty > 0)
+    BEGIN
+        SET @ErrorMessage = N'کالایی برای سفارش انتخاب نشده است'
+        RETURN
+    END
+    SET @FinancYear = SUBSTRING(@StrDate, 1, 4)
+    SELECT @RDBaseNo = ISNULL(MAX(RDBaseNo), 0) + 1 FROM GRDBHeader WHERE TypeNo = 1805 AND FinancYear = @FinancYear
+    INSERT INTO GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode, TGCode, Description, [time])
+    VALUES (1805, @FinancYear, @RDBaseNo, dbo.SDateN(GETDATE()), @StrDate, @CustomerID, @VisitorID, @InvCode, @TGCode, @Desc, CONVERT(nvarchar(8), GETDATE(), 108))
+    SET @id = SCOPE_IDENTITY()
+    EXEC dbo.S_Set_OrderLines @id, @tblorder, @dtPrize
+    SET @OK = 1
+END
+GO
+-- FrmOrderEntry: replaces the lines, prizes, centre, customer, visitor and description of open order @RDBaseNo of @OrderDate's year.
+CREATE PROCEDURE dbo.S_Upd_Order @tblorder dbo.OrderTable READONLY, @InvCode int, @CustomerID int, @OK int OUTPUT, @VisitorID int,
+    @dtPrize dbo.PrizeDetailID READONLY, @ErrorMessage nvarchar(300) OUTPUT, @Desc nvarchar(500), @RDBaseNo int, @OrderDate nvarchar(10), @BaseDate int
+AS
+BEGIN
+    DECLARE @id int
+    SET @OK = 0
+    SELECT @id = idGRDB FROM GRDBHeader WHERE TypeNo = 1805 AND FinancYear = SUBSTRING(@OrderDate, 1, 4) AND RDBaseNo = @RDBaseNo AND CompFlag = 0
+    IF @id IS NULL
+        SET @ErrorMessage = N'درخواست باز با این شماره یافت نشد'
+    ELSE IF NOT EXISTS (SELECT 1 FROM @tblorder WHERE ProdQty > 0)
+        SET @ErrorMessage = N'کالایی برای سفارش انتخاب نشده است'
+    ELSE
+    BEGIN
+        UPDATE GRDBHeader SET InvCode = @InvCode, DetailCode1 = @CustomerID, DetailCode2 = @VisitorID, Description = @Desc WHERE idGRDB = @id
+        EXEC dbo.S_Set_OrderLines @id, @tblorder, @dtPrize
+        SET @OK = 1
+    END
+END
+GO
+-- FrmSalesManager: approves open order @RDBaseNo of @FinancYear: an approved request (TypeNo 1801, BaseNo = the order) with its lines, the order
+-- closed and its prizes kept on the approval (OrderOkID). @OK 1 done; 0 with @ErrorMessage.
+CREATE PROCEDURE dbo.S_Ins_OrderOk @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @RDBaseNo int, @FinancYear nvarchar(4), @UserCode int
+AS
+BEGIN
+    DECLARE @id int, @okid int, @No int
+    SET @OK = 0
+    SELECT @id = idGRDB FROM GRDBHeader WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo AND CompFlag = 0
+    IF @id IS NULL
+    BEGIN
+        SET @ErrorMessage = N'درخواست باز با این شماره یافت نشد'
+        RETURN
+    END
+    SELECT @No = ISNULL(MAX(RDBaseNo), 0) + 1 FROM GRDBHeader WHERE TypeNo = 1801 AND FinancYear = @FinancYear
+    INSERT INTO GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode, UserCode, TGCode, Description, [time], BaseNo)
+    SELECT 1801, FinancYear, @No, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode, @UserCode, TGCode, Description, CONVERT(nvarchar(8), GETDATE(), 108), RDBaseNo
+    FROM GRDBHeader WHERE idGRDB = @id
+    SET @okid = SCOPE_IDENTITY()
+    INSERT INTO GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, SecondAmount, Fee, ItemDesc1, RowDesc)
+    SELECT 1801, FinancYear, @No, ItemRow, GoodCode, Amount, SecondAmount, Fee, ItemDesc1, RowDesc
+    FROM GoodRDBase WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo
+    UPDATE GRDBHeader SET CompFlag = 1 WHERE idGRDB = @id
+    UPDATE S_SalesPromotion SET OrderOkID = @okid WHERE OrderID = @id
+    SET @OK = 1
+END
+GO
+-- FrmSalesManager: issues the sale invoice of approved order @InidBase (I_spDRFactInsert) dated @FactDate and marks the prizes chosen
+-- (@dtprize) as paid on it. @Ok 0 issued; 1 with @ErrDesc.
+CREATE PROCEDURE dbo.I_spDRFactInsertFinal @InidBase int, @FactDate int, @Margin int, @InDelayFact int, @Award int, @ErrDesc nvarchar(500) OUTPUT,
+    @Ok int OUTPUT, @UserCode int, @dtprize dbo.PrizeDetailID READONLY
+AS
+BEGIN
+    DECLARE @FinancYear nvarchar(4), @FactNo int
+    SET @Ok = 1
+    IF NOT EXISTS (SELECT 1 FROM GRDBHeader WHERE idGRDB = @InidBase AND TypeNo = 1801)
+        SET @ErrDesc = N'تایید درخواست یافت نشد'
+    ELSE IF EXISTS (SELECT 1 FROM Fact_ref WHERE idGRDB = @InidBase)
+        SET @ErrDesc = N'برای این تایید درخواست فاکتور صادر شده است'
+    ELSE
+    BEGIN
+        EXEC dbo.I_spDRFactInsert @InidBase, 16, @UserCode, @InDelayFact, @FactDate, @Margin, @Award, 0, 0, 0
+        SELECT @FinancYear = FinancYear, @FactNo = FactNo FROM Fact_ref WHERE idGRDB = @InidBase AND TypeNo = 12
+        UPDATE S_SalesPromotion SET FactType = 12, FinancYear = @FinancYear, FactNo = @FactNo
+        WHERE OrderOkID = @InidBase AND PrizeDetailID IN (SELECT PrizeDetailID FROM @dtprize)
+        SET @Ok = 0
+    END
+END
+GO
