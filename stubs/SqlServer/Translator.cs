@@ -360,7 +360,7 @@ class Translator
         }
         var tv = eng.TableVar(v);
         if (tv != null) return Quote(tv);
-        cur.Vars.Add(v); return v;
+        v = v.ToLowerInvariant(); cur.Vars.Add(v); return v;
     }
 
     public static string NameText(Tok t) => t.K == K.Name ? string.Join(".", t.Parts.Select(p => p.V)) : t.V;
