@@ -20,9 +20,17 @@ CREATE TABLE GoodPicture (
     Pictures varbinary(max) NULL
 )
 GO
+-- Class of a goods category (GoodCategory is made by a later script).
+CREATE FUNCTION dbo.G_fnCatClass (@CatCode int)
+RETURNS smallint
+AS
+BEGIN
+    RETURN (SELECT CatclassCode FROM GoodCategory WHERE CatCode = @CatCode)
+END
+GO
 CREATE VIEW GoodV
 AS
-SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode
 FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID
 GO
 -- The parts of a delimited list, one row each.

@@ -356,7 +356,8 @@ CREATE TABLE S_SalesPromotion (
     PrizeDetailID int NULL,
     FactType smallint NULL,
     FinancYear nvarchar(4) NULL,
-    FactNo int NULL
+    FactNo int NULL,
+    FactDate int NULL
 )
 GO
 -- Each good's prices in the last price list (GoodPriceTypeH, 08_Buy.sql) in force on @Date.
@@ -474,23 +475,8 @@ BEGIN
     SELECT * FROM dbo.S_Fn_OrderPrizes(@IdGrdb, (SELECT StrDate FROM GRDBHeader WHERE idGRDB = @IdGrdb))
 END
 GO
--- Writes order @id's lines (@tblorder) and the prizes chosen of what it earns (@dtPrize) to GoodRDBase and S_SalesPromotion.
-CREATE PROCEDURE dbo.S_Set_OrderLines @id int, @tblorder dbo.OrderTable READONLY, @dtPrize dbo.PrizeDetailID READONLY
-AS
-BEGIN
-    DECLARE @FinancYear nvarchar(4), @RDBaseNo int, @StrDate nvarchar(10)
-    SELECT @FinancYear = FinancYear, @RDBaseNo = RDBaseNo, @StrDate = StrDate FROM GRDBHeader WHERE idGRDB = @id
-    DELETE FROM GoodRDBase WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo
-    DELETE FROM S_SalesPromotion WHERE OrderID = @id
-    INSERT INTO GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, Fee)
-    SELECT 1805, @FinancYear, @RDBaseNo, (SELECT COUNT(*) FROM @tblorder x WHERE x.ProductID <= o.ProductID), o.ProductID, o.ProdQty, o.ProdPrice
-    FROM @tblorder o WHERE o.ProdQty > 0
-    INSERT INTO S_SalesPromotion (OrderID, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID)
-    SELECT @id, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID
-    FROM dbo.S_Fn_OrderPrizes(@id, @StrDate) WHERE PrizeDetailID IN (SELECT PrizeDetailID FROM @dtPrize)
-END
-GO
--- FrmOrderEntry: saves a new customer order (request TypeNo 1805) dated today. @OK 1 saved; 0 with @ErrorMessage.
+-- FrmOrderEntry: saves a new customer order (request TypeNo 1805) dated today with its lines (@tblorder) and the prizes chosen (@dtPrize) of
+-- what it earns. @OK 1 saved; 0 with @ErrorMessage.
 CREATE PROCEDURE dbo.S_Ins_Order @tblorder dbo.OrderTable READONLY, @InvCode int, @CustomerID int, @OK int OUTPUT, @VisitorID int,
     @dtPrize dbo.PrizeDetailID READONLY, @ErrorMessage nvarchar(300) OUTPUT, @Desc nvarchar(500), @TGCode nvarchar(10)
 AS
@@ -507,7 +493,14 @@ BEGIN
     INSERT INTO GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode, TGCode, Description, [time])
     VALUES (1805, @FinancYear, @RDBaseNo, dbo.SDateN(GETDATE()), @StrDate, @CustomerID, @VisitorID, @InvCode, @TGCode, @Desc, CONVERT(nvarchar(8), GETDATE(), 108))
     SET @id = SCOPE_IDENTITY()
-    EXEC dbo.S_Set_OrderLines @id, @tblorder, @dtPrize
+    DELETE FROM GoodRDBase WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo
+    DELETE FROM S_SalesPromotion WHERE OrderID = @id
+    INSERT INTO GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, Fee)
+    SELECT 1805, @FinancYear, @RDBaseNo, (SELECT COUNT(*) FROM @tblorder x WHERE x.ProductID <= o.ProductID), o.ProductID, o.ProdQty, o.ProdPrice
+    FROM @tblorder o WHERE o.ProdQty > 0
+    INSERT INTO S_SalesPromotion (OrderID, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID)
+    SELECT @id, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID
+    FROM dbo.S_Fn_OrderPrizes(@id, @StrDate) WHERE PrizeDetailID IN (SELECT PrizeDetailID FROM @dtPrize)
     SET @OK = 1
 END
 GO
@@ -516,9 +509,9 @@ CREATE PROCEDURE dbo.S_Upd_Order @tblorder dbo.OrderTable READONLY, @InvCode int
     @dtPrize dbo.PrizeDetailID READONLY, @ErrorMessage nvarchar(300) OUTPUT, @Desc nvarchar(500), @RDBaseNo int, @OrderDate nvarchar(10), @BaseDate int
 AS
 BEGIN
-    DECLARE @id int
+    DECLARE @id int, @FinancYear nvarchar(4) = SUBSTRING(@OrderDate, 1, 4), @StrDate nvarchar(10)
     SET @OK = 0
-    SELECT @id = idGRDB FROM GRDBHeader WHERE TypeNo = 1805 AND FinancYear = SUBSTRING(@OrderDate, 1, 4) AND RDBaseNo = @RDBaseNo AND CompFlag = 0
+    SELECT @id = idGRDB, @StrDate = StrDate FROM GRDBHeader WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo AND CompFlag = 0
     IF @id IS NULL
         SET @ErrorMessage = N'درخواست باز با این شماره یافت نشد'
     ELSE IF NOT EXISTS (SELECT 1 FROM @tblorder WHERE ProdQty > 0)
@@ -526,7 +519,14 @@ BEGIN
     ELSE
     BEGIN
         UPDATE GRDBHeader SET InvCode = @InvCode, DetailCode1 = @CustomerID, DetailCode2 = @VisitorID, Description = @Desc WHERE idGRDB = @id
-        EXEC dbo.S_Set_OrderLines @id, @tblorder, @dtPrize
+        DELETE FROM GoodRDBase WHERE TypeNo = 1805 AND FinancYear = @FinancYear AND RDBaseNo = @RDBaseNo
+        DELETE FROM S_SalesPromotion WHERE OrderID = @id
+        INSERT INTO GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, Fee)
+        SELECT 1805, @FinancYear, @RDBaseNo, (SELECT COUNT(*) FROM @tblorder x WHERE x.ProductID <= o.ProductID), o.ProductID, o.ProdQty, o.ProdPrice
+        FROM @tblorder o WHERE o.ProdQty > 0
+        INSERT INTO S_SalesPromotion (OrderID, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID)
+        SELECT @id, GoodCode, ProAmount, ProQty, ProPayment, PromotionID, ConditionID, LevelID, PrizeType, PrizeDetailID
+        FROM dbo.S_Fn_OrderPrizes(@id, @StrDate) WHERE PrizeDetailID IN (SELECT PrizeDetailID FROM @dtPrize)
         SET @OK = 1
     END
 END
@@ -573,7 +573,7 @@ BEGIN
     BEGIN
         EXEC dbo.I_spDRFactInsert @InidBase, 16, @UserCode, @InDelayFact, @FactDate, @Margin, @Award, 0, 0, 0
         SELECT @FinancYear = FinancYear, @FactNo = FactNo FROM Fact_ref WHERE idGRDB = @InidBase AND TypeNo = 12
-        UPDATE S_SalesPromotion SET FactType = 12, FinancYear = @FinancYear, FactNo = @FactNo
+        UPDATE S_SalesPromotion SET FactType = 12, FinancYear = @FinancYear, FactNo = @FactNo, FactDate = @FactDate
         WHERE OrderOkID = @InidBase AND PrizeDetailID IN (SELECT PrizeDetailID FROM @dtprize)
         SET @Ok = 0
     END

@@ -61,7 +61,7 @@ Public Class ZenriRiaTests
                                                             E.DSID = "1" : E.Customer = "9301" : E.VisitorID = "9302"
                                                             Dim Lines = CType(Members.Field(E, "dtprodpro"), DataTable)
                                                             Lines.Rows.Add("Z9301", 3D, 1000D) : Lines.Rows.Add("Z9302", 2D, 2000D)
-                                                            Members.Invoke(E, "btnOk_Click", Nothing, EventArgs.Empty)
+                                                            Dialogs.Answering(Sub() Members.Invoke(E, "btnOk_Click", Nothing, EventArgs.Empty))
                                                         End Sub)
                 End Sub)
         Assert.Equal({"1805 9301 9302 1 Z9301 3 1000", "1805 9301 9302 1 Z9302 2 2000"},
