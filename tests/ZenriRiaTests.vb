@@ -67,4 +67,30 @@ Public Class ZenriRiaTests
         Assert.Equal({"1805 9301 9302 1 Z9301 3 1000", "1805 9301 9302 1 Z9302 2 2000"},
                      Rows("Select h.TypeNo, h.DetailCode1, h.DetailCode2, h.InvCode, b.GoodCode, b.Amount, b.Fee From GRDBHeader h Join GoodRDBase b On b.TypeNo = h.TypeNo And b.FinancYear = h.FinancYear And b.RDBaseNo = h.RDBaseNo Where h.DetailCode1 = 9301 Order By b.GoodCode"))
     End Sub
+
+    ' Edit of a listed order: its line changed and a line added replace the order's rows.
+    <Fact>
+    Public Sub EditedOrderReplacesItsLines()
+        Parties()
+        Dim No = Order()
+        Manager(Sub(M, G)
+                    Dialogs.Answering(Of FrmOrderEntry)(Sub() Members.Invoke(M, "radMenuItem3_Click", Nothing, EventArgs.Empty),
+                                                        Sub(E)
+                                                            Dim Lines = CType(Members.Field(E, "dtprodpro"), DataTable)
+                                                            Lines.Rows(0)("ProdQty") = 5D : Lines.Rows.Add("Z9302", 2D, 2000D)
+                                                            Dialogs.Answering(Sub() Members.Invoke(E, "btnOk_Click", Nothing, EventArgs.Empty))
+                                                        End Sub)
+                End Sub, No)
+        Assert.Equal({"Z9301 5 1000", "Z9302 2 2000"}, Rows("Select GoodCode, Amount, Fee From GoodRDBase Where TypeNo = 1805 And RDBaseNo = " & No & " And FinancYear = N'" & Pub1.curDate.Substring(0, 4) & "' Order By GoodCode"))
+    End Sub
+
+    ' Approval of a listed order: an approved request (1801) based on it with its rows, and the order closed.
+    <Fact>
+    Public Sub ApprovalMakesAnApprovedRequestOfTheOrder()
+        Parties()
+        Dim No = Order()
+        Manager(Sub(M, G) Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem7_Click", Nothing, EventArgs.Empty)), No)
+        Assert.Equal({"1801 9301 Z9301 3 1000"}, Rows("Select h.TypeNo, h.DetailCode1, b.GoodCode, b.Amount, b.Fee From GRDBHeader h Join GoodRDBase b On b.TypeNo = h.TypeNo And b.FinancYear = h.FinancYear And b.RDBaseNo = h.RDBaseNo Where h.TypeNo = 1801 And h.BaseNo = " & No & " And h.DetailCode1 = 9301"))
+        Assert.Equal({"True"}, Rows("Select CompFlag From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9301 And RDBaseNo = " & No))
+    End Sub
 End Class
