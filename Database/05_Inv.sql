@@ -57,7 +57,7 @@ CREATE TABLE GRDBHeader (
     DetailCode2 int NULL,
     InvCode smallint NULL,
     UserCode int NULL,
-    TGCode int NULL,
+    TGCode smallint NULL,
     SerialNo nvarchar(50) NULL,
     Description nvarchar(500) NULL,
     Margin float NULL,

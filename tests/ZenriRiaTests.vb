@@ -9,7 +9,8 @@ Public Class ZenriRiaTests
     Private Shared Sub Parties()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From Fact Where DetailCode1 = 9301 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9301)" &
+                   SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 = 9301)" &
+                                   " Delete From Fact Where DetailCode1 = 9301 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9301)" &
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9301', N'Z9302') Delete From GRDBHeader Where DetailCode1 = 9301" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9301, 9302) Delete From Good Where GoodCode In (N'Z9301', N'Z9302')" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9301, N'مشتري سفارش')" &
@@ -19,13 +20,13 @@ Public Class ZenriRiaTests
                End Sub)
     End Sub
 
-    ' An open order (1805) of today for 9301 at centre 1 with 3 x Z9301 at 1000; returns its RDBaseNo.
+    ' An open order (1805) of today for 9301 at centre 1, settlement 1, with 3 x Z9301 at 1000; returns its RDBaseNo.
     Private Shared Function Order() As Integer
         Dim No As Integer
         Ui.Run(Sub()
                    Dim Y = Pub1.curDate.Substring(0, 4)
                    No = CInt(TestDb.Scalar("Select IsNull(Max(RDBaseNo), 0) + 1 From GRDBHeader Where TypeNo = 1805 And FinancYear = N'" & Y & "'"))
-                   SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode) Values (1805, N'" & Y & "', " & No & ", " & Pub1.curDateN & ", N'" & Pub1.curDate & "', 9301, 9302, 1)" &
+                   SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode, TGCode) Values (1805, N'" & Y & "', " & No & ", " & Pub1.curDateN & ", N'" & Pub1.curDate & "', 9301, 9302, 1, 1)" &
                                    " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, Fee) Values (1805, N'" & Y & "', " & No & ", 1, N'Z9301', 3, 1000)")
                End Sub)
         Return No
@@ -92,5 +93,19 @@ Public Class ZenriRiaTests
         Manager(Sub(M, G) Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem7_Click", Nothing, EventArgs.Empty)), No)
         Assert.Equal({"1801 9301 Z9301 3 1000"}, Rows("Select h.TypeNo, h.DetailCode1, b.GoodCode, b.Amount, b.Fee From GRDBHeader h Join GoodRDBase b On b.TypeNo = h.TypeNo And b.FinancYear = h.FinancYear And b.RDBaseNo = h.RDBaseNo Where h.TypeNo = 1801 And h.BaseNo = " & No & " And h.DetailCode1 = 9301"))
         Assert.Equal({"True"}, Rows("Select CompFlag From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9301 And RDBaseNo = " & No))
+    End Sub
+    ' Invoice of a checked approved request: a sale invoice (12) of the request with its rows, and the request's credit flag set.
+    <Fact>
+    Public Sub InvoiceIsIssuedForTheApprovedRequest()
+        Parties()
+        Dim No = Order()
+        Manager(Sub(M, G) Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem7_Click", Nothing, EventArgs.Empty)), No)
+        Dim Ok = CInt(Rows("Select RDBaseNo From GRDBHeader Where TypeNo = 1801 And DetailCode1 = 9301")(0))
+        Manager(Sub(M, G)
+                    G.CurrentRow.Cells(1).Value = True
+                    Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem13_Click", Nothing, EventArgs.Empty))
+                End Sub, Ok, "gridOkOrder", "radMenuRetMain_Click")
+        Assert.Equal({"12 9302 Z9301 3 1000 3000"}, Rows("Select f.TypeNo, f.DetailCode2, i.GoodCode, i.Amount, i.Fee, f.FactPrice From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Join GRDBHeader h On h.idGRDB = f.idGRDB Where h.TypeNo = 1801 And f.DetailCode1 = 9301"))
+        Assert.Equal({"1"}, Rows("Select Desc3 From GRDBHeader Where TypeNo = 1801 And DetailCode1 = 9301"))
     End Sub
 End Class

@@ -76,6 +76,9 @@ namespace ZenriRia
                 radMenuItem11 = M("جزئیات", radMenuItem11_Click), radMenuItem13 = M("صدور فاکتور", radMenuItem13_Click), radMenuItem22 = M("برگشت تایید", radMenuItem22_Click),
                 radMenuItem21 = M("حذف تایید", radMenuItem21_Click), radMenuItem14 = M("چاپ", radMenuItem14_Click), radMenuItem12 = M("اکسل", radMenuItem12_Click) });
             gridOkOrder = new GridEX { Dock = DockStyle.Fill };
+            // its layout's own columns before the bound ones: the prize choice, the invoice check (Cells[1]) and the payment delay
+            gridOkOrder.Columns.AddRange(new DataGridViewColumn[] { new DataGridViewTextBoxColumn { Name = "Jayeze", HeaderText = "جایزه" },
+                new DataGridViewCheckBoxColumn { Name = "Check", HeaderText = "انتخاب" }, new DataGridViewTextBoxColumn { Name = "Delay", HeaderText = "مهلت" } });
             contextMenuStrip1 = new ContextMenuStrip(components);
             contextMenuStrip1.Items.AddRange(new ToolStripItem[] {
                 صورتوضعیتمشتریToolStripMenuItem = T("صورت وضعیت مشتری", صورتوضعیتمشتریToolStripMenuItem_Click),
