@@ -949,6 +949,13 @@ Err_:
 #End Region
 
 
+    ' A viewer grid with no layout of its own takes a column per field of the rows it shows (frmFact, frmGRDB).
+    Public Sub ShowTableInFG(ByVal Rows As DataTable, ByVal VSList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+        VSList.Cols = Rows.Columns.Count
+        For C As Integer = 0 To Rows.Columns.Count - 1 : VSList.ColKey(C) = Rows.Columns(C).ColumnName : VSList.TextMatrix(0, C) = Rows.Columns(C).ColumnName : Next
+        Tools.ReportFGTable(Rows, VSList, False, True, False, -1, 1)
+    End Sub
+
     Public Function FlxCreateDataTable(flex As C1.Win.C1FlexGrid.C1FlexGridBase) As DataTable
 
         Dim dt = New DataTable()

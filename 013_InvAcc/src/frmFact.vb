@@ -61,9 +61,7 @@ Friend Class frmFact
             If h.Columns.Contains("Description") Then txtDesc.Text = Tools.NullCheck(.Item("Description"), "")
         End With
         Dim Rows As DataTable = DevTools.ParamSelect("SELECT * FROM FactItem1 WHERE TypeNo = @p0 AND FinancYear = @p1 AND FactNo = @p2", Nothing, pTypeNo, Trim(CStr(pFinancYear)), pFactNo)
-        fgList.Cols = Rows.Columns.Count
-        For C As Integer = 0 To Rows.Columns.Count - 1 : fgList.ColKey(C) = Rows.Columns(C).ColumnName : fgList.TextMatrix(0, C) = Rows.Columns(C).ColumnName : Next
-        Tools.ReportFGTable(Rows, fgList, False, True, False, -1, 1)
+        DevTools.ShowTableInFG(Rows, fgList)
         Me.Text = "صورتحساب " & dcmTypeNo.Text & " - " & pFactNo
         If OwnerForm Is Nothing Then Me.Show() Else Me.Show(OwnerForm)
     End Sub
