@@ -465,8 +465,8 @@ and (f.StrDate between '" + jalnetixCalendar5.TextDate + "' and '" + jalnetixCal
             }
 
             var VRes = new JMLoader();
-            // Without Jet OLE DB (Mono) Config.mdb cannot be read here (and its connection's finalizer would end the process): the report folder then stays the default below.
-            if (Type.GetType("Mono.Runtime") == null) try { VRes.SqlConDB(ff, ref Server, ref DB, ref Uid, ref RepPath, ref RepServer, ref RepDB, ref RepUid,
+            // Without Jet OLE DB (Mono) Config.mdb cannot be read here: the report folder then stays the default below.
+            try { VRes.SqlConDB(ff, ref Server, ref DB, ref Uid, ref RepPath, ref RepServer, ref RepDB, ref RepUid,
                 ref RepPwd); } catch (NotImplementedException) { }
             if (RepPath.Trim() == "")
                 RepPath = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(Assembly.GetEntryAssembly().Location),
