@@ -27,10 +27,10 @@ if [ -n "$TTAC" ] && ! (exec 3<>"/dev/tcp/127.0.0.1/${TTAC_PORT:-8733}") 2>/dev/
 fi
 
 ODBC="$REPO/run/odbc"
-DRV=/usr/lib/x86_64-linux-gnu/odbc
+DRV="$(dirname "$(dpkg -L libsqliteodbc | grep '/libsqlite3odbc\.so$')")"
 {
   printf '[SQLite3]\nDescription=SQLite3 ODBC Driver\nDriver=%s/libsqlite3odbc.so\n\n' "$DRV"
-  cat "$REPO/stubs/SqlServer/odbcinst.ini"
+  sed "s|^Driver = |Driver = $DRV/|" "$REPO/stubs/SqlServer/odbcinst.ini"
 } >"$ODBC/odbcinst.ini"
 printf '[JMODBC]\nDriver=SQL Server\nServer=127.0.0.1\nPort=%s\nDatabase=misdb\nTDS_Version=7.3\n' "$PORT" >"$ODBC/odbc.ini"
 export ODBCSYSINI="$ODBC" ODBCINI="$ODBC/odbc.ini" JMPUB_CONFIG_DRIVER="${JMPUB_CONFIG_DRIVER:-SQLite3}"
