@@ -256,3 +256,11 @@ RETURN (
     GROUP BY H.InvCode, D.GoodCode
 )
 GO
+-- 013 master data (issue 13)
+-- Goods categories with their inventory account (frmCatAcc: the account code is edited in column 2, its description shows in column 3).
+CREATE VIEW INA_vwGoodCat
+AS
+SELECT C.CatCode, C.CatName, C.AstCode, A.AstAccDesc
+FROM GoodCategory C
+LEFT JOIN A_AstAccIdent A ON A.AstAccCode = C.AstCode
+GO

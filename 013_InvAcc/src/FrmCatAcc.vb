@@ -24,8 +24,13 @@ Partial Friend Class frmCatAcc
     Private Sub dgList_AfterEdit(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles dgList.AfterEdit
         On Error Resume Next
         If e.Col = 2 Then
-            If Len(Trim(dgList.Item(e.Row, 3))) = 0 Or Len(dgList.Item(e.Row, 2)) > 4 Then
+            ' The cell holds a number: its length is taken as text.
+            If Len(Trim(dgList.Item(e.Row, 3))) = 0 Or Len(CStr(dgList.Item(e.Row, 2))) > 4 Then
                 dgList.Item(e.Row, 2) = AstCode
+            ElseIf CStr(dgList.Item(e.Row, 2)) <> AstCode Then
+                ' The grid shows a view, which nothing writes back: the category's account is written here and the view read again.
+                DevTools.ParamExec("UPDATE GoodCategory SET AstCode = @p0 WHERE CatCode = @p1", CInt(Val(dgList.Item(e.Row, 2))), CInt(dgList.Item(e.Row, 0)))
+                adcCatSource.DataSource = UseX("INA_vwGoodCat")
             End If
             If Err.Number = 6160 Then
                 Err.Clear()

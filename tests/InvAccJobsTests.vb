@@ -1,0 +1,47 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 013_InvAcc master data, orders and tools as frmMain's ribbon opens them (issue 13).
+Public Class InvAccJobsTests
+    Private Shared Function Box(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
+        Return CType(F.Controls.Find(Name, True).Single, T)
+    End Function
+
+    ' Types a cell as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.C1FlexGrid, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    Private Shared Function GridRow(ByVal G As C1.Win.C1FlexGrid.C1FlexGrid, ByVal Col As Integer, ByVal Value As String) As Integer
+        For R = G.Rows.Fixed To G.Rows.Count - 1
+            If CStr(G(R, Col)) = Value Then Return R
+        Next
+        Throw New Exception(Value & " not in the grid")
+    End Function
+
+    ' A category's inventory account typed in the grid is saved and its name shown; a code of five characters is put back.
+    <Fact>
+    Public Sub CategoryAccountTypedInTheGridIsSavedAndALongCodeIsPutBack()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (1351, 1352)")
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (1351, N'موجودي مواد', 13)")
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (1352, N'موجودي كالاي ساخته شده', 13)")
+        SQLLib.ExecuteX("Update GoodCategory Set AstCode = 1351 Where CatCode = 1")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه كالا", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "dgList")
+            Dim R = GridRow(G, 0, "1")
+            Assert.Equal("موجودي مواد", CStr(G(R, 3)))
+            Typed(G, R, 2, "1352")
+            Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
+            R = GridRow(G, 0, "1")
+            Assert.Equal("موجودي كالاي ساخته شده", CStr(G(R, 3)))
+            Typed(G, R, 2, "11301")
+            Assert.Equal("1352", CStr(G(R, 2)))
+            Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
+        End Sub)
+    End Sub
+End Class
