@@ -44,4 +44,22 @@ Public Class InvAccJobsTests
             Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
         End Sub)
     End Sub
+
+    ' Space on a voucher kind turns its "makes a voucher" flag on in BaseDoc, and again off.
+    <Fact>
+    Public Sub VoucherKindFlagToggledInTheGridIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From BaseDoc Where OpCode = 9301")
+        SQLLib.ExecuteX("Insert Into BaseDoc (OpCode, DocDesc, sysId, DocFlag) Values (9301, N'سند رسيد انبار', 3, 0)")
+        MainTests.FromRibbon("حسابداري انبار", "سند حسابداري", Sub(F)
+            Dim A = CType(F, frmAccDoc)
+            A.DataCombo1.SelectedIndex = A.DataCombo1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(V) CInt(V("InvCode")) = 3)
+            Dim G = A.DataGrid1
+            G.Select(GridRow(G, 0, "9301"), 1)
+            Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Space))
+            Assert.True(CBool(TestDb.Scalar("Select DocFlag From BaseDoc Where OpCode = 9301")))
+            Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Space))
+            Assert.False(CBool(TestDb.Scalar("Select DocFlag From BaseDoc Where OpCode = 9301")))
+        End Sub)
+    End Sub
 End Class

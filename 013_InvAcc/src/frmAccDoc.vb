@@ -28,6 +28,8 @@ Friend Class frmAccDoc
         End If
         ' Commits the toggled DocFlag into the bound row so the grid shows it.
         adcBaseDoc.EndEdit()
+        ' The rows are a copy of BaseDoc: the toggled flag is written to the table.
+        DevTools.ParamExec("UPDATE BaseDoc SET DocFlag = @p0 WHERE OpCode = @p1", CBool(adcBaseDoc.Current.Item("DocFlag")), CInt(adcBaseDoc.Current.Item("OpCode")))
     End Sub
 
     Private Sub frmAccDoc_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
