@@ -264,3 +264,24 @@ SELECT C.CatCode, C.CatName, C.AstCode, A.AstAccDesc
 FROM GoodCategory C
 LEFT JOIN A_AstAccIdent A ON A.AstAccCode = C.AstCode
 GO
+-- Orders known to the follow-up screen (frmOrder.InitForm reads them).
+CREATE TABLE B_orderIdent (
+    OrderCode int NOT NULL PRIMARY KEY,
+    OrderDesc nvarchar(200) NULL
+)
+GO
+-- Follow-up of a purchase order (base document idGRDB): proforma (P..), transport (t..) and up to ten licences (l..); dates as day numbers (frmOrder).
+CREATE TABLE B_OrderInfo (
+    idGRDB int NOT NULL PRIMARY KEY, orderDatail int NULL, pNumber nvarchar(50) NULL, PDocumentNumber nvarchar(50) NULL, pDate int NULL,
+    PRequestType nvarchar(100) NULL, PExpireDate int NULL, PTransactionType nvarchar(100) NULL, PInssuranceExpireDate int NULL,
+    PRegisterNumber nvarchar(50) NULL, PCountry nvarchar(100) NULL, PLicenceNumber nvarchar(50) NULL, PCompanyCode int NULL, PShortCutCompanyCode int NULL,
+    POpenBankCode int NULL, PContractType nvarchar(100) NULL, PRegisterType nvarchar(100) NULL, PConditionType nvarchar(100) NULL,
+    PInssuranceNumber nvarchar(50) NULL, PInssuranceDate int NULL, PInssuranceCondition nvarchar(100) NULL, PArzType int NULL,
+    PArz float NULL, PConvertNumber float NULL, PRial float NULL, tNumber nvarchar(50) NULL, tDate int NULL, tExpireDate int NULL,
+    tRegisterNumber nvarchar(50) NULL, tCompanyCode int NULL, tConditionType nvarchar(100) NULL, tArzType int NULL, tArz float NULL,
+    tConvertNumber float NULL, tRial float NULL, tDestCustom nvarchar(100) NULL, tLeaveCompany int NULL, transVic nvarchar(100) NULL,
+    tLeaveCustom nvarchar(100) NULL, tCountry nvarchar(100) NULL, tPackingType nvarchar(100) NULL,
+    lNumber1 nvarchar(50) NULL, lDate1 int NULL, lExpireDate1 int NULL, lNumber2 nvarchar(50) NULL, lDate2 int NULL, lExpireDate2 int NULL, lNumber3 nvarchar(50) NULL, lDate3 int NULL, lExpireDate3 int NULL, lNumber4 nvarchar(50) NULL, lDate4 int NULL, lExpireDate4 int NULL, lNumber5 nvarchar(50) NULL, lDate5 int NULL, lExpireDate5 int NULL,
+    lNumber6 nvarchar(50) NULL, lDate6 int NULL, lExpireDate6 int NULL, lNumber7 nvarchar(50) NULL, lDate7 int NULL, lExpireDate7 int NULL, lNumber8 nvarchar(50) NULL, lDate8 int NULL, lExpireDate8 int NULL, lNumber9 nvarchar(50) NULL, lDate9 int NULL, lExpireDate9 int NULL, lNumber10 nvarchar(50) NULL, lDate10 int NULL, lExpireDate10 int NULL
+)
+GO

@@ -62,4 +62,24 @@ Public Class InvAccJobsTests
             Assert.False(CBool(TestDb.Scalar("Select DocFlag From BaseDoc Where OpCode = 9301")))
         End Sub)
     End Sub
+
+    ' The order follow-up screen offers the currencies and saves what was typed on its pages.
+    <Fact>
+    Public Sub OrderFollowUpIsSavedWithItsDatesAsDayNumbers()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("If Not Exists (Select * From A_Arz Where ACode = 93) Insert Into A_Arz (ACode, AName) Values (93, N'يورو')")
+        SQLLib.ExecuteX("Delete From B_OrderInfo")
+        MainTests.FromRibbon("حسابداري انبار", "اطلاعات تكميلي و پيگيري سفارشات", Sub(F)
+            Dim Cur = Box(Of ComboBox)(F, "PArzType")
+            Assert.Contains("يورو", Cur.Items.Cast(Of DataRowView).Select(Function(V) CStr(V("AName"))))
+            Cur.SelectedValue = 93
+            Box(Of TextBox)(F, "PNumber").Text = "PF-1405-7"
+            Box(Of MaskedTextBox)(F, "PDate").Text = "1405/02/01"
+            Box(Of TextBox)(F, "PArz").Text = "2500"
+            Box(Of TextBox)(F, "lNumber1").Text = "L-88"
+            Assert.Empty(Dialogs.Answering(Sub() Box(Of Button)(F, "cmdExit").PerformClick()))
+        End Sub)
+        Dim Row = SQLLib.SelectX("Select pNumber, pDate, PArzType, PArz, lNumber1 From B_OrderInfo").Rows.Cast(Of DataRow).Single
+        Assert.Equal({"PF-1405-7", CStr(DateConvert.DtoN("1405/02/01")), "93", "2500", "L-88"}, Row.ItemArray.Select(Function(V) CStr(V)).ToArray())
+    End Sub
 End Class

@@ -24,6 +24,8 @@ Partial Friend Class frmOrder
         AddMark = True
         FirstFloaded = True
         ACRows = JMPUB.SQLLib.UseX("G_Base", "basetype=2")
+        ' The currency lists and the earlier values of the other lists (nothing else fills them).
+        fillCombos()
         Me.Hide()
     End Sub
 
