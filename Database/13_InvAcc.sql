@@ -285,3 +285,12 @@ CREATE TABLE B_OrderInfo (
     lNumber6 nvarchar(50) NULL, lDate6 int NULL, lExpireDate6 int NULL, lNumber7 nvarchar(50) NULL, lDate7 int NULL, lExpireDate7 int NULL, lNumber8 nvarchar(50) NULL, lDate8 int NULL, lExpireDate8 int NULL, lNumber9 nvarchar(50) NULL, lDate9 int NULL, lExpireDate9 int NULL, lNumber10 nvarchar(50) NULL, lDate10 int NULL, lExpireDate10 int NULL
 )
 GO
+-- Receipt/delivery types a warehouse allows (AllowFlag 1); 014 frmSetGoodRDType offers them as the follow-up type of a type.
+CREATE TABLE I_RDTypeInvAllow (
+    InvCode int NOT NULL,
+    RDType smallint NOT NULL,
+    RecDlvType smallint NOT NULL,
+    AllowFlag bit NOT NULL DEFAULT 1,
+    PRIMARY KEY (InvCode, RDType, RecDlvType)
+)
+GO

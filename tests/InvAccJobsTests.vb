@@ -82,4 +82,32 @@ Public Class InvAccJobsTests
         Dim Row = SQLLib.SelectX("Select pNumber, pDate, PArzType, PArz, lNumber1 From B_OrderInfo").Rows.Cast(Of DataRow).Single
         Assert.Equal({"PF-1405-7", CStr(DateConvert.DtoN("1405/02/01")), "93", "2500", "L-88"}, Row.ItemArray.Select(Function(V) CStr(V)).ToArray())
     End Sub
+
+    ' A return-receipt type defined in the configuration (014) is offered by the return-receipt screen; a type without a description is refused.
+    <Fact>
+    Public Sub ReturnReceiptTypeDefinedInConfigurationIsOfferedByTheReturnReceipt()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodRDType Where RDType = 1 And RecDlvType = 193")
+        Try
+            MainTests.FromRibbon("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+                Box(Of Button)(F, "cmdNewRD").PerformClick()
+                Dim Code = Box(Of TextBox)(F, "txtRecDlvType")
+                Code.Text = "193"
+                Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+                Assert.Contains("لطفا شرح نوع را وارد کنيد", Dialogs.Answering(Sub() Box(Of Button)(F, "cmdSaveRD").PerformClick()))
+                Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = "برگشت از مصرف"
+                Box(Of TextBox)(F, "txtRDClassCode").Text = "1"
+                Box(Of CheckBox)(F, "chkBackFlag").Checked = True
+                Assert.Contains("ثبت شد", Dialogs.Answering(Sub() Box(Of Button)(F, "cmdSaveRD").PerformClick()))
+            End Sub)
+            Assert.True(CBool(TestDb.Scalar("Select BackFlag From GoodRDType Where RDType = 1 And RecDlvType = 193")))
+            MainTests.FromRibbon("حسابداري انبار", "برگشت رسيد", Sub(F)
+                Dim G = CType(F, frmGoodInOut)
+                Assert.Equal("193", G.txtTypeNo.Text)
+                Assert.Equal("برگشت از مصرف", Trim(G.dcmTypeNo.Text))
+            End Sub)
+        Finally
+            SQLLib.ExecuteX("Delete From GoodRDType Where RDType = 1 And RecDlvType = 193")
+        End Try
+    End Sub
 End Class

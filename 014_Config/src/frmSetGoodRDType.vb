@@ -863,7 +863,7 @@ ErrHand:
     End Sub
     ''' <summary>
     ''' This reads only the first row of RS_Find, and callers run it only when the lookup returned
-    ''' rows. BackFlag, DetailName, SecondUnitFlag, TransFlag, BaseFlag, BHReterive, BIReterive,
+    ''' rows. BackFlag, SecondUnitFlag, TransFlag, BaseFlag, BHReterive, BIReterive,
     ''' batchFlag and BatchEdit are read without a DBNull check.
     ''' </summary>
     Private Sub Fill_FormRD()
@@ -883,7 +883,7 @@ ErrHand:
         cmbRDClassCode.SelectedValue = IIf(IsDBNull(RS_Find.Rows(0).Item("RDClassCode")) = True, 0, RS_Find.Rows(0).Item("RDClassCode"))
         txtRDClassCode.Text = cmbRDClassCode.SelectedValue
         chkDetailNo.CheckState = IIf(IsDBNull(RS_Find.Rows(0).Item("DetailNo")) = True, 0, 1)
-        txtDetailName.Text = RS_Find.Rows(0).Item("DetailName")
+        txtDetailName.Text = RS_Find.Rows(0).Item("DetailName") & ""
         chkPrjDetailType.CheckState = IIf(IsDBNull(RS_Find.Rows(0).Item("PrjDetailType")) = True, 0, 1)
         txtPrjDetailName.Text = IIf(IsDBNull(RS_Find.Rows(0).Item("PrjDetailName")) = True, "", RS_Find.Rows(0).Item("PrjDetailName"))
         chkSecondUnitFlagRD.CheckState = IIf(CBool(RS_Find.Rows(0).Item("SecondUnitFlag")) = True, 1, 0)
@@ -895,24 +895,24 @@ ErrHand:
 
         ' Stored classes 1, 2 and 3 map to radios 0, 1 and 2. Checking a radio reloads
         ' cmbBaseTypeNoRD, so these lines come before the base number is selected.
-        optBaseTypeClass(0).Checked = IIf(RS_Find.Rows(0).Item("BaseTypeClass") = 1, True, False)
-        optBaseTypeClass(1).Checked = IIf(RS_Find.Rows(0).Item("BaseTypeClass") = 2, True, False)
-        optBaseTypeClass(2).Checked = IIf(RS_Find.Rows(0).Item("BaseTypeClass") = 3, True, False)
+        optBaseTypeClass(0).Checked = IIf(Val(RS_Find.Rows(0).Item("BaseTypeClass") & "") = 1, True, False)
+        optBaseTypeClass(1).Checked = IIf(Val(RS_Find.Rows(0).Item("BaseTypeClass") & "") = 2, True, False)
+        optBaseTypeClass(2).Checked = IIf(Val(RS_Find.Rows(0).Item("BaseTypeClass") & "") = 3, True, False)
         txtBaseNameRD.Text = IIf(IsDBNull(RS_Find.Rows(0).Item("BaseName")), "", RS_Find.Rows(0).Item("BaseName"))
         ' A Null base number is looked up as 0. The text box is then copied from the combo, so it
         ' shows a code only when the loaded list holds it.
         cmbBaseTypeNoRD.SelectedValue = IIf(IsDBNull(RS_Find.Rows(0).Item("BaseTypeNo")) = True, 0, RS_Find.Rows(0).Item("BaseTypeNo"))
         txtBaseTypeNoRD.Text = cmbBaseTypeNoRD.SelectedValue
         chkBHReterive.CheckState = IIf(CBool(RS_Find.Rows(0).Item("BHReterive")) = True, 1, 0)
-        cmbDetailNo.Text = IIf(RS_Find.Rows(0).Item("DetailNo") = 1, "تفصيل اول", _
-                                IIf(RS_Find.Rows(0).Item("DetailNo") = 2, "تفصيل دوم", ""))
+        cmbDetailNo.Text = IIf(Val(RS_Find.Rows(0).Item("DetailNo") & "") = 1, "تفصيل اول", _
+                                IIf(Val(RS_Find.Rows(0).Item("DetailNo") & "") = 2, "تفصيل دوم", ""))
 
-        cmbPrjDetailType.Text = IIf(RS_Find.Rows(0).Item("PrjDetailType") = 1, "تفصيل اول", _
-                                IIf(RS_Find.Rows(0).Item("PrjDetailType") = 2, "تفصيل دوم", ""))
+        cmbPrjDetailType.Text = IIf(Val(RS_Find.Rows(0).Item("PrjDetailType") & "") = 1, "تفصيل اول", _
+                                IIf(Val(RS_Find.Rows(0).Item("PrjDetailType") & "") = 2, "تفصيل دوم", ""))
 
         chkBIReterive.CheckState = IIf(CBool(RS_Find.Rows(0).Item("BIReterive")) = True, 1, 0)
-        optReciveRD.Checked = IIf(RS_Find.Rows(0).Item("DRType") = 1, True, False)
-        optDeliverRD.Checked = IIf(RS_Find.Rows(0).Item("DRType") = 2, True, False)
+        optReciveRD.Checked = IIf(Val(RS_Find.Rows(0).Item("DRType") & "") = 1, True, False)
+        optDeliverRD.Checked = IIf(Val(RS_Find.Rows(0).Item("DRType") & "") = 2, True, False)
         cmbDlvRecType.SelectedValue = IIf(IsDBNull(RS_Find.Rows(0).Item("DlvRecType")) = True, 0, RS_Find.Rows(0).Item("DlvRecType"))
         txtDlvRecType.Text = cmbDlvRecType.SelectedValue
         cmbDrInvCode.SelectedValue = IIf(IsDBNull(RS_Find.Rows(0).Item("DrInvCode")) = True, 0, RS_Find.Rows(0).Item("DrInvCode"))
