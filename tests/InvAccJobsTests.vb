@@ -1,0 +1,113 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 013_InvAcc master data, orders and tools as frmMain's ribbon opens them (issue 13).
+Public Class InvAccJobsTests
+    Private Shared Function Box(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
+        Return CType(F.Controls.Find(Name, True).Single, T)
+    End Function
+
+    ' Types a cell as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.C1FlexGrid, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    Private Shared Function GridRow(ByVal G As C1.Win.C1FlexGrid.C1FlexGrid, ByVal Col As Integer, ByVal Value As String) As Integer
+        For R = G.Rows.Fixed To G.Rows.Count - 1
+            If CStr(G(R, Col)) = Value Then Return R
+        Next
+        Throw New Exception(Value & " not in the grid")
+    End Function
+
+    ' A category's inventory account typed in the grid is saved and its name shown; a code of five characters is put back.
+    <Fact>
+    Public Sub CategoryAccountTypedInTheGridIsSavedAndALongCodeIsPutBack()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (1351, 1352)")
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (1351, N'موجودي مواد', 13)")
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (1352, N'موجودي كالاي ساخته شده', 13)")
+        SQLLib.ExecuteX("Update GoodCategory Set AstCode = 1351 Where CatCode = 1")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه كالا", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "dgList")
+            Dim R = GridRow(G, 0, "1")
+            Assert.Equal("موجودي مواد", CStr(G(R, 3)))
+            Typed(G, R, 2, "1352")
+            Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
+            R = GridRow(G, 0, "1")
+            Assert.Equal("موجودي كالاي ساخته شده", CStr(G(R, 3)))
+            Typed(G, R, 2, "11301")
+            Assert.Equal("1352", CStr(G(R, 2)))
+            Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
+        End Sub)
+    End Sub
+
+    ' Space on a voucher kind turns its "makes a voucher" flag on in BaseDoc, and again off.
+    <Fact>
+    Public Sub VoucherKindFlagToggledInTheGridIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From BaseDoc Where OpCode = 9301")
+        SQLLib.ExecuteX("Insert Into BaseDoc (OpCode, DocDesc, sysId, DocFlag) Values (9301, N'سند رسيد انبار', 3, 0)")
+        MainTests.FromRibbon("حسابداري انبار", "سند حسابداري", Sub(F)
+            Dim A = CType(F, frmAccDoc)
+            A.DataCombo1.SelectedIndex = A.DataCombo1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(V) CInt(V("InvCode")) = 3)
+            Dim G = A.DataGrid1
+            G.Select(GridRow(G, 0, "9301"), 1)
+            Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Space))
+            Assert.True(CBool(TestDb.Scalar("Select DocFlag From BaseDoc Where OpCode = 9301")))
+            Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Space))
+            Assert.False(CBool(TestDb.Scalar("Select DocFlag From BaseDoc Where OpCode = 9301")))
+        End Sub)
+    End Sub
+
+    ' The order follow-up screen offers the currencies and saves what was typed on its pages.
+    <Fact>
+    Public Sub OrderFollowUpIsSavedWithItsDatesAsDayNumbers()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("If Not Exists (Select * From A_Arz Where ACode = 93) Insert Into A_Arz (ACode, AName) Values (93, N'يورو')")
+        SQLLib.ExecuteX("Delete From B_OrderInfo")
+        MainTests.FromRibbon("حسابداري انبار", "اطلاعات تكميلي و پيگيري سفارشات", Sub(F)
+            Dim Cur = Box(Of ComboBox)(F, "PArzType")
+            Assert.Contains("يورو", Cur.Items.Cast(Of DataRowView).Select(Function(V) CStr(V("AName"))))
+            Cur.SelectedValue = 93
+            Box(Of TextBox)(F, "PNumber").Text = "PF-1405-7"
+            Box(Of MaskedTextBox)(F, "PDate").Text = "1405/02/01"
+            Box(Of TextBox)(F, "PArz").Text = "2500"
+            Box(Of TextBox)(F, "lNumber1").Text = "L-88"
+            Assert.Empty(Dialogs.Answering(Sub() Box(Of Button)(F, "cmdExit").PerformClick()))
+        End Sub)
+        Dim Row = SQLLib.SelectX("Select pNumber, pDate, PArzType, PArz, lNumber1 From B_OrderInfo").Rows.Cast(Of DataRow).Single
+        Assert.Equal({"PF-1405-7", CStr(DateConvert.DtoN("1405/02/01")), "93", "2500", "L-88"}, Row.ItemArray.Select(Function(V) CStr(V)).ToArray())
+    End Sub
+
+    ' A return-receipt type defined in the configuration (014) is offered by the return-receipt screen; a type without a description is refused.
+    <Fact>
+    Public Sub ReturnReceiptTypeDefinedInConfigurationIsOfferedByTheReturnReceipt()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodRDType Where RDType = 1 And RecDlvType = 193")
+        Try
+            MainTests.FromRibbon("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+                Box(Of Button)(F, "cmdNewRD").PerformClick()
+                Dim Code = Box(Of TextBox)(F, "txtRecDlvType")
+                Code.Text = "193"
+                Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+                Assert.Contains("لطفا شرح نوع را وارد کنيد", Dialogs.Answering(Sub() Box(Of Button)(F, "cmdSaveRD").PerformClick()))
+                Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = "برگشت از مصرف"
+                Box(Of TextBox)(F, "txtRDClassCode").Text = "1"
+                Box(Of CheckBox)(F, "chkBackFlag").Checked = True
+                Assert.Contains("ثبت شد", Dialogs.Answering(Sub() Box(Of Button)(F, "cmdSaveRD").PerformClick()))
+            End Sub)
+            Assert.True(CBool(TestDb.Scalar("Select BackFlag From GoodRDType Where RDType = 1 And RecDlvType = 193")))
+            MainTests.FromRibbon("حسابداري انبار", "برگشت رسيد", Sub(F)
+                Dim G = CType(F, frmGoodInOut)
+                Assert.Equal("193", G.txtTypeNo.Text)
+                Assert.Equal("برگشت از مصرف", Trim(G.dcmTypeNo.Text))
+            End Sub)
+        Finally
+            SQLLib.ExecuteX("Delete From GoodRDType Where RDType = 1 And RecDlvType = 193")
+        End Try
+    End Sub
+End Class
