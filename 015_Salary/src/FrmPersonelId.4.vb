@@ -231,7 +231,7 @@ Partial Friend Class FrmPersonelId
             JobInit.SelectedIndex = -1
             InsurNo.Text = ""
             TaxType.SelectedIndex = 0
-            InsurType.SelectedValue = CStr(0)
+            InsurType.SelectedValue = CShort(0)
             EmpType.SelectedIndex = 0
             EmpKarmand.SelectedIndex = 0
             ShiftCode.SelectedIndex = 0
@@ -252,13 +252,13 @@ Partial Friend Class FrmPersonelId
             BPlace.Text = ""
             BPlace.Text = ""
             Address.Text = ""
-            TaxBranch.SelectedValue = "1"
+            TaxBranch.SelectedValue = 1
             BankCode.SelectedValue = "0"
             GradeCode.SelectedValue = "0"
             GradField.SelectedValue = "0"
             WayCode.SelectedValue = "0"
             ShiftTemp.SelectedValue = "0"
-            InsurBranch.SelectedValue = "1"
+            InsurBranch.SelectedValue = 1
             IsAdvance(0).Checked = True
             IsAdvance(1).Checked = False
 

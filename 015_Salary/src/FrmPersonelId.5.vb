@@ -151,10 +151,11 @@ Private Sub m_new_Click(ByVal eventSender As System.Object, ByVal eventArgs As S
         EmpType.SelectedIndex = 0
         EmpKarmand.SelectedIndex = 0
         ShiftCode.SelectedIndex = 0
-        InsurType.SelectedValue = "0"
+        ' Defaults in the column's own type (smallint type, int branches): Mono's ComboBox matches SelectedValue with Equals, without converting.
+        InsurType.SelectedValue = CShort(0)
         ' Insurance branch and tax branch default to "1", while the other lookups default to "0".
-        InsurBranch.SelectedValue = "1"
-        TaxBranch.SelectedValue = "1"
+        InsurBranch.SelectedValue = 1
+        TaxBranch.SelectedValue = 1
         BankCode.SelectedValue = "0"
         GradeCode.SelectedValue = "0"
         GradField.SelectedValue = "0"

@@ -1,0 +1,118 @@
+Imports JMPUB
+Imports Xunit
+
+' 015_Salary's payroll jobs from the ribbon's "حقوق و دستمزد" tab, and 004_Personel's from "پرسنلي"; staff codes 9951-9959, payroll month 1405/1.
+Public Class SalaryJobsTests
+    Public Sub New()
+        Ui.Run(Sub() TestDb.LoggedIn())
+    End Sub
+
+    ' Opens the screen of the ribbon button, hands it to Act (answering each message box, whose texts come back), then closes frmMain.
+    Friend Shared Function OnScreen(ByVal Tab As String, ByVal Button As String, ByVal Act As Action(Of Form)) As List(Of String)
+        Dim Texts As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
+                       Texts.AddRange(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim F As Form = M.MdiChildren.Single
+                       Texts.AddRange(Dialogs.Answering(Sub()
+                                                            Application.DoEvents()
+                                                            Act(F)
+                                                        End Sub))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Return Texts
+    End Function
+
+    ' The control by its Name, or by the form's member of that name (screens whose controls carry no Name).
+    Friend Shared Function Box(ByVal F As Control, ByVal Name As String) As Control
+        Dim Found = F.Controls.Find(Name, True)
+        If Found.Length > 0 Then Return Found(0)
+        Return CType(F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase).GetValue(F, Nothing), Control)
+    End Function
+
+    ' Types the text into the box and presses Enter in it, as the user does.
+    Friend Shared Sub Enter(ByVal F As Control, ByVal Name As String, ByVal Text As String)
+        Dim B = Box(F, Name)
+        B.Text = Text
+        Members.Invoke(B, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    Friend Shared Sub Click(ByVal F As Control, ByVal Name As String)
+        CType(Box(F, Name), Button).PerformClick()
+    End Sub
+
+    Friend Shared Function Lines(ByVal Sql As String) As String()
+        Return SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray()
+    End Function
+
+    ' Two employees with orders (fix pay 100M and 60M, cost group 1) and the insurance and tax tables of 1405, as their screens store them.
+    Friend Shared Sub TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9951, 9952) Delete From P_SalaryOrderLast Where Pcode In (9951, 9952) " &
+            "Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Fish Where Pcode In (9951, 9952) " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account) Values (9951, N'علي', N'رضايي', 0, 0, 1, 1, 1, 1, N'1001') " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account) Values (9952, N'مريم', N'احمدي', 0, 0, 1, 1, 1, 0, N'1002') " &
+            "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9951, 0, 1, 80000000, 20000000, 0, 1405, 1) " &
+            "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9952, 0, 1, 60000000, 0, 0, 1405, 1) " &
+            "Delete From P_InsurTable Where Yeeaar = 1405 Insert Into P_InsurTable (Yeeaar, InsurType, EmpIns, BossIns, IdelIns) Values (1405, 0, 7, 20, 3) " &
+            "Delete From P_TaxTable Where Yeeaar = 1405 Insert Into P_TaxTable (Yeeaar, LowLimit, UpLimit, TaxPercent) Values (1405, 0, 50000000, 0) " &
+            "Insert Into P_TaxTable (Yeeaar, LowLimit, UpLimit, TaxPercent) Values (1405, 50000000, NULL, 10)")
+    End Sub
+
+    ' A new employee is saved from the personnel file once the code is a staff detail account; a code that is not one is refused.
+    <Fact>
+    Public Sub PersonnelFileSavesANewEmployee()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9953, 9959) Delete From A_DetailAccIdent Where DetailAccCode = 9953 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9953, N'حسن كريمي', 3)")
+        Dim Texts = OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
+                                                                   Click(F, "m_new")
+                                                                   Enter(F, "Pcode", "9959")
+                                                                   Enter(F, "Pcode", "9953")
+                                                                   Box(F, "Fname").Text = "حسن"
+                                                                   Box(F, "Lname").Text = "كريمي"
+                                                                   Box(F, "Account").Text = "2001"
+                                                                   Click(F, "m_Save")
+                                                               End Sub)
+        Assert.Contains(Texts, Function(T) T.StartsWith("كد پرسنل بايد در حسابهاي تفصيل"))
+        Assert.Equal({"حسن كريمي 2001 0 1 1"}, Lines("Select Fname, Lname, Account, TaxType, InsurBranch, TaxBranch From P_Personel Where Pcode = 9953"))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Personel Where Pcode = 9959")))
+    End Sub
+
+    ' The payroll run gives each employee with an order and work days a payslip whose net pay follows from the order, the insurance and the tax table.
+    <Fact>
+    Public Sub PayrollRunWritesPayslips()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 1, 227.334) Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9952, 1405, 1, 113.667)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save"))
+            Assert.Contains("محاسبات با موفقيت انجام شد ", Texts)
+            Assert.Equal({"9951 100000000 7000000 4300000 88700000", "9952 30000000 2100000 0 27900000"},
+                         Lines("Select Pcode, Round(GrossPay, 0), EmpIns, Tax, NetPay From P_Fish Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 1 Delete From P_Action Where Pcode In (9951, 9952) Update P_CalcMonth Set Yeeaar = 1404, Moonth = 12")
+        End Try
+    End Sub
+
+    ' With work days for someone who has no order in force the run stops and lists him.
+    <Fact>
+    Public Sub PayrollRunStopsOnAnEmployeeWithoutOrder()
+        TwoEmployees()
+        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CalcMonth = 2 Where Pcode = 9952 Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9952, 1405, 1, 100)")
+        Try
+            Dim Listed As String = ""
+            Dim Texts = OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Dialogs.Answering(Of Form)(Sub() Click(F, "m_save"), Sub(D)
+                                                                                                                                 Listed = D.GetType.Name
+                                                                                                                                 D.Close()
+                                                                                                                             End Sub))
+            Assert.Equal("frmOrderTest", Listed)
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Fish Where Yeeaar = 1405 And Moonth = 1")))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
+        End Try
+    End Sub
+End Class
