@@ -55,8 +55,8 @@ Public Class SalaryJobsTests
     Friend Shared Sub TwoEmployees()
         SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9951, 9952) Delete From P_SalaryOrderLast Where Pcode In (9951, 9952) " &
             "Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Fish Where Pcode In (9951, 9952) " &
-            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account) Values (9951, N'علي', N'رضايي', 0, 0, 1, 1, 1, 1, N'1001') " &
-            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account) Values (9952, N'مريم', N'احمدي', 0, 0, 1, 1, 1, 0, N'1002') " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account, Karmand, ShiftCode) Values (9951, N'علي', N'رضايي', 0, 0, 1, 1, 1, 1, N'1001', 0, 0) " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account, Karmand, ShiftCode) Values (9952, N'مريم', N'احمدي', 0, 0, 1, 1, 1, 0, N'1002', 0, 0) " &
             "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9951, 0, 1, 80000000, 20000000, 0, 1405, 1) " &
             "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9952, 0, 1, 60000000, 0, 0, 1405, 1) " &
             "Delete From P_InsurTable Where Yeeaar = 1405 Insert Into P_InsurTable (Yeeaar, InsurType, EmpIns, BossIns, IdelIns) Values (1405, 0, 7, 20, 3) " &
@@ -114,5 +114,24 @@ Public Class SalaryJobsTests
         Finally
             SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
         End Try
+    End Sub
+
+    ' Work days of the month: the hours typed, Friday hours with them, land in P_Action (work is the month's hours less the absence).
+    <Fact>
+    Public Sub WorkSheetSavesTheMonthsHours()
+        TwoEmployees()
+        Dim Next_ As String = ""
+        Dim Texts = OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
+                                                           Click(F, "m_new")
+                                                           Enter(F, "Pcode", "9951")
+                                                           Box(F, "Over").Text = "10"
+                                                           Box(F, "Friday").Text = "8"
+                                                           Box(F, "Absence").Text = "7.334"
+                                                           Members.Invoke(Box(F, "Absence"), "OnLeave", EventArgs.Empty)
+                                                           Click(F, "m_Save")
+                                                       End Sub)
+        Assert.Empty(Texts)
+        Assert.Equal({"220 10 8 7.334"}, Lines("Select [Work], [Over], Friday, absence From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode = 9951"))
+        SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
     End Sub
 End Class

@@ -422,6 +422,13 @@ Friend Class frmAction
             Call pcode_valid()
         End If
     End Sub
+    Private Sub m_Next_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles m_Next.Click
+        PId.MoveNext()
+        If PId.Count > 0 Then
+            Pcode.Text = PId.Current("Pcode")
+            Call pcode_valid()
+        End If
+    End Sub
     ''' <summary>
     ''' Validates hours against the salary type, refuses a month whose salary is already calculated,
     ''' then inserts or updates the single P_Action row keyed by year, month and Pcode.
@@ -464,7 +471,7 @@ Friend Class frmAction
         cond = " Yeeaar = " & SqlNumber(Yeeaar.Text) & " And Moonth = " & Str(Moonth.SelectedIndex + 1) & " And Pcode = " & SqlNumber(Pcode.Text)
         Act = JMPUB.SQLLib.UseX("P_Action", cond)
         If Act.Rows.Count = 0 Then
-            SqlT = " INSERT INTO P_Action (Pcode,Moonth,Yeeaar,[Work],[Over],overHoliday,night,defwork,vacwiths,vacnons,Seek,absence,trafic,lunch,deflunch,defWash,Disease,mision,prepay,Shift) VALUES ("
+            SqlT = " INSERT INTO P_Action (Pcode,Moonth,Yeeaar,[Work],[Over],overHoliday,night,defwork,vacwiths,vacnons,Seek,absence,trafic,lunch,deflunch,defWash,Disease,mision,prepay,Shift,Friday,ShiftTime) VALUES ("
             SqlT = SqlT & SqlNumber(Pcode.Text)
             SqlT = SqlT & "," & CStr(Moonth.SelectedIndex + 1)
             SqlT = SqlT & "," & SqlNumber(Yeeaar.Text)
@@ -485,7 +492,8 @@ Friend Class frmAction
             SqlT = SqlT & "," & SqlNumber(Mision.Text)
             ' A new row always starts with prepay 0.
             SqlT = SqlT & ",0"
-            SqlT = SqlT & "," & CStr(ShiftCode.SelectedIndex) & ")"
+            SqlT = SqlT & "," & CStr(ShiftCode.SelectedIndex)
+            SqlT = SqlT & "," & SqlNumber(Friday.Text) & "," & SqlNumber(ShiftTime.Text) & ")"
         Else
             SqlT = " UPDATE P_Action SET [work] ="
             SqlT = SqlT & SqlNumber(Work.Text)
@@ -507,6 +515,7 @@ Friend Class frmAction
             ' prepay.
             SqlT = SqlT & ", prepay =" & IIf(VB.IsDBNull(Act.Rows(0).Item("prepay")), 0, Act.Rows(0).Item("prepay"))
             SqlT = SqlT & ", Shift =" & ShiftCode.SelectedIndex
+            SqlT = SqlT & ", Friday =" & SqlNumber(Friday.Text) & ", ShiftTime =" & SqlNumber(ShiftTime.Text)
             SqlT = SqlT & " WHERE  Yeeaar = " & SqlNumber(Yeeaar.Text) & " And Moonth = " & Str(Moonth.SelectedIndex + 1) & " And Pcode = " & SqlNumber(Pcode.Text)
         End If
         RVal = JMPUB.SQLLib.ExecuteX(SqlT)
