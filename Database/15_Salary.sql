@@ -58,7 +58,7 @@ CREATE TABLE P_BaseRate ([Group] int NOT NULL PRIMARY KEY, DaySalary float NULL,
 GO
 CREATE TABLE P_Tab_Job (BJob_Code nvarchar(20) NOT NULL PRIMARY KEY, BJob_Desc nvarchar(200) NULL)
 GO
-CREATE TABLE P_Chart (DepId int IDENTITY(1,1) NOT NULL PRIMARY KEY, DepCode int NULL, DepDesc nvarchar(200) NULL, PDepId int NULL, ManagPcode int NULL, idJobCode int NULL)
+CREATE TABLE P_Chart (DepId int IDENTITY(1,1) NOT NULL PRIMARY KEY, DepCode int NULL, DepDesc nvarchar(200) NULL, PDepId int NULL, ManagPcode int NULL, idJobCode int NULL, JobCode nvarchar(20) NULL, Detail int NULL)
 GO
 CREATE TABLE P_Constant (
     CYear int NULL, CoeOver float NULL, CoeFriday float NULL, CoeNight float NULL, CoeAbsence float NULL, coeOverHoliday float NULL,

@@ -134,4 +134,33 @@ Public Class SalaryJobsTests
         Assert.Equal({"220 10 8 7.334"}, Lines("Select [Work], [Over], Friday, absence From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode = 9951"))
         SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
     End Sub
+
+    ' Clicks the tree node and picks "new" from its menu; the unit dialog gets the code and description (first, if asked, none) and OK.
+    Private Shared Sub NewUnit(ByVal F As Form, ByVal Node As TreeNode, ByVal Code As String, ByVal Desc As String, ByVal Texts As List(Of String), Optional ByVal EmptyFirst As Boolean = False)
+        Dim Tree = CType(Box(F, "TreeView1"), TreeView)
+        Members.Invoke(Tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0))
+        Dim Tries = 0
+        Texts.AddRange(Dialogs.Answering(Of Form)(Sub() CType(Box(F, "contextpop_gcat"), Object).Items("contextpop_new").PerformClick(),
+                                                   Sub(D)
+                                                       Box(D, "DepCode").Text = Code
+                                                       If Tries = 0 AndAlso EmptyFirst Then Click(D, "cmdOk")
+                                                       Box(D, "DepDesc").Text = Desc
+                                                       Click(D, "cmdOk")
+                                                       Tries += 1
+                                                   End Sub))
+    End Sub
+
+    ' The organisation tree opens on the company, takes a unit under it and one under that unit (a unit without description is refused).
+    <Fact>
+    Public Sub OrgTreeAddsUnits()
+        SQLLib.ExecuteX("Delete From P_Chart Where DepCode In (9951, 9952)")
+        Dim Texts As New List(Of String)
+        Texts.AddRange(OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F)
+                                                                     Dim Tree = CType(Box(F, "TreeView1"), TreeView)
+                                                                     NewUnit(F, Tree.Nodes(0), "9951", "مالي", Texts, True)
+                                                                     NewUnit(F, Tree.Nodes.Find("R" & TestDb.Scalar("Select DepId From P_Chart Where DepCode = 9951").ToString, True).Single, "9952", "حسابداري", Texts)
+                                                                 End Sub))
+        Assert.Equal({"شرح وارد نشده"}, Texts.ToArray)
+        Assert.Equal({"9951 مالي ", "9952 حسابداري 9951"}, Lines("Select C.DepCode, C.DepDesc, P.DepCode From P_Chart C Left Join P_Chart P On P.DepId = C.PDepId Where C.DepCode In (9951, 9952) Order By C.DepCode"))
+    End Sub
 End Class

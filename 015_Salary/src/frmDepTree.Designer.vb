@@ -144,6 +144,7 @@ Partial Class frmDepTree
         'ImageList1
         '
         Me.ImageList1.ImageStream = CType(resources.GetObject("ImageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        For ImgNo As Integer = 1 To 11 - Me.ImageList1.Images.Count : Me.ImageList1.Images.Add(New System.Drawing.Bitmap(16, 16)) : Next
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList1.Images.SetKeyName(0, "Circle_0.gif")
         Me.ImageList1.Images.SetKeyName(1, "About.gif")
