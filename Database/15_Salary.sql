@@ -184,6 +184,39 @@ GO
 CREATE VIEW prs_grFish AS
 SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo, P.idBankCode FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
 GO
+-- Payroll reports of frmCoYearMonth (report2/3/40/30/31: payslip rows; report6: work; report13: non-continuous items; report14: advances).
+CREATE VIEW QR2_001 AS
+SELECT F.*, P.Fname, P.Lname, C.DepCode, C.DepDesc FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode LEFT JOIN P_Chart C ON C.DepId = F.DepId
+GO
+CREATE VIEW QR3_001 AS
+SELECT F.Yeeaar, F.Moonth, F.Pcode, F.CostCode, P.Fname, P.Lname, F.Account, B.BaseDesc AS BankDesc, F.NetPay FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
+LEFT JOIN P_Base B ON B.BaseType = 9 AND B.BaseCode = P.idBankCode
+GO
+CREATE VIEW QR4_001 AS
+SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo, C.DepCode, C.DepDesc, J.BaseDesc AS JobDesc, O.Sal1, O.Sal2, O.Sal3, O.Sal4, O.Sal5, O.Sal6,
+       O.Sal7, O.Sal8, O.Sal9, O.Sal10, O.Sal11, O.Sal12, A.[Work], A.[Over], A.night, A.Friday, A.absence
+FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode LEFT JOIN P_Chart C ON C.DepId = F.DepId LEFT JOIN P_Base J ON J.idBase = F.idJobCode
+LEFT JOIN P_SalaryOrderLast O ON O.OrderId = F.OrderId LEFT JOIN P_Action A ON A.Pcode = F.Pcode AND A.Yeeaar = F.Yeeaar AND A.Moonth = F.Moonth
+GO
+CREATE VIEW QR6_001 AS
+SELECT A.*, P.Fname, P.Lname FROM P_Action A JOIN P_Personel P ON A.Pcode = P.Pcode
+GO
+CREATE VIEW QR13_01 AS
+SELECT N.Yeeaar, N.Moonth, N.PCode AS Pcode, P.Fname, P.Lname, N.PDType, N.PDCode, D.PDDesc, N.InAmount, N.DescR FROM P_NCPayDef N JOIN P_Personel P ON N.PCode = P.Pcode
+JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
+GO
+CREATE VIEW QR14_01 AS
+SELECT A.Yeeaar, A.Moonth, A.Pcode, P.Fname, P.Lname, P.Account, A.Advance FROM P_Advance A JOIN P_Personel P ON A.Pcode = P.Pcode
+GO
+CREATE VIEW QR30_01 AS
+SELECT F.Yeeaar, F.Moonth, F.Pcode, F.CostCode, V.CostDesc, P.Fname, P.Lname, F.GrossPay, F.EmpIns, F.Tax, F.Advance, F.NCOut, F.NetPay FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
+LEFT JOIN P_vwCostCenter V ON V.CostCode = F.CostCode
+GO
+CREATE VIEW QR31_01 AS
+SELECT F.Yeeaar, F.Moonth, F.Pcode, F.CostCode, P.Fname, P.Lname, F.Account, P.idBankCode, B.BaseDesc AS BankDesc, F.NetPay FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
+LEFT JOIN P_Base B ON B.BaseType = 9 AND B.BaseCode = P.idBankCode
+WHERE F.Account IS NOT NULL AND F.Account <> ''
+GO
 -- Order print (frmSalaryOrder): final orders (QR9_003) and drafts (QR90_03) with the person, unit, job, post and order type.
 CREATE VIEW QR9_003 AS
 SELECT O.*, P.Fname, P.Lname, P.Pname, P.NationalID, P.IdNo, P.EmployDatestr, C.DepDesc, J.BaseDesc AS JobDesc, T.BaseDesc AS PostDesc, K.BaseDesc AS OrderTypeDesc

@@ -31,6 +31,9 @@ Module Program
         End If
         Pub1.objYear.FinancYearLoad("")
         Pub1.curDateN = DateConvert.DtoN(Pub1.curDate)
+        ' The payroll year (P_Constant.CYear) that the payroll screens read; the constants screens set it again when they save.
+        Dim Pc As DataTable = SQLLib.SelectX("Select CYear From P_Constant")
+        If Pc.Rows.Count > 0 Then Pub1.CurYear = Tools.NullCheck(Pc.Rows(0)("CYear"), "")
 
         Application.Run(New frmMain)
         DevTools.CloseConnection()

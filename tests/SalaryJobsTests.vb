@@ -163,4 +163,31 @@ Public Class SalaryJobsTests
         Assert.Equal({"شرح وارد نشده"}, Texts.ToArray)
         Assert.Equal({"9951 مالي ", "9952 حسابداري 9951"}, Lines("Select C.DepCode, C.DepDesc, P.DepCode From P_Chart C Left Join P_Chart P On P.DepId = C.PDepId Where C.DepCode In (9951, 9952) Order By C.DepCode"))
     End Sub
+
+    ' The payslip report, opened first thing, offers the payroll year and previews the month's slips of the code ranges typed.
+    <Fact>
+    Public Sub PayslipReportPreviewsTheMonthsSlips()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, GrossPay, NetPay) Values (1405, 2, 9951, 0, 100000000, 88700000) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, GrossPay, NetPay) Values (1405, 2, 9952, 0, 30000000, 27900000)")
+        Try
+            Dim Year As String = "", Slips As DataTable = Nothing
+            Dim Texts = OnScreen("حقوق و دستمزد", "صدور فيش حقوق", Sub(F)
+                                                                     Year = Box(F, "yeeaar").Text
+                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 1
+                                                                     Box(F, "FCoCode").Text = "0"
+                                                                     Box(F, "FPcode").Text = "9951"
+                                                                     Box(F, "TPcode").Text = "9952"
+                                                                     Click(F, "m_save")
+                                                                     Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text.EndsWith("report40.rpt"))
+                                                                     Slips = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
+                                                                     V.Close()
+                                                                 End Sub)
+            Assert.Empty(Texts)
+            Assert.Equal("1405", Year)
+            Assert.Equal({"9951 رضايي 88700000", "9952 احمدي 27900000"}, Slips.Rows.Cast(Of DataRow).Select(Function(R) R("Pcode") & " " & R("Lname") & " " & R("NetPay")).ToArray())
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 2")
+        End Try
+    End Sub
 End Class

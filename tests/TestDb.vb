@@ -30,6 +30,7 @@ Friend Module TestDb
         Pub1.rsConfig = New DataView(SQLLib.SelectX("Select * From Z_Config"))
         Pub1.objYear.FinancYearLoad("")
         Pub1.curDateN = DateConvert.DtoN(Pub1.curDate)
+        Pub1.CurYear = TestDb.Scalar("Select CYear From P_Constant").ToString
     End Sub
 
     Friend Function Scalar(ByVal Sql As String) As Object

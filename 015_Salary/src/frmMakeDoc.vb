@@ -82,8 +82,6 @@ Friend Class frmMakeDoc
         Moonth.Items.Add("بهمن")
         Moonth.Items.Add("اسفند")
 
-        ' Nothing at start sets CurYear (only the constants screen does); the payroll year of P_Constant stands in.
-        If Pub1.CurYear = "" Then Pub1.CurYear = Tools.NullCheck(SQLLib.UseX("P_Constant").Rows(0)("CYear"), "")
         Yeeaar.Text = Pub1.CurYear
         ' This date is overwritten as soon as Moonth gets a selection below, because
         ' SelectedIndexChanged calls Moonth_end.
