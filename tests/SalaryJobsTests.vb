@@ -190,4 +190,29 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 2")
         End Try
     End Sub
+
+    ' The bank disk (Melli) writes FL<date>.PAY into the folder the user picks: a header with the count and the total, then account and net pay per slip.
+    <Fact>
+    Public Sub BankDiskWritesThePayFileWhereTheUserChose()
+        TwoEmployees()
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "salaryDisk" & Process.GetCurrentProcess.Id)
+        IO.Directory.CreateDirectory(Dir)
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك ملي') " &
+                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9951, N'1001', 88700000) Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9952, N'1002', 27900000)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "ديسك بانك ملي", Sub(F)
+                                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 2
+                                                                    CType(Box(F, "BranchCode"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951"))
+                                                                    CType(Members.Field(F, "_FolderBrowserDialogTextDBF"), FolderBrowserDialog).SelectedPath = Dir
+                                                                    Dialogs.Answering(Of Form)(Sub() Click(F, "m_saveText"), Sub(D) D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick())
+                                                                End Sub)
+            Dim File = IO.Path.Combine(Dir, "FL" & Pub1.curDate.Substring(2).Replace("/", "") & ".PAY")
+            Assert.True(IO.File.Exists(File), String.Join("|", Texts))
+            Assert.Equal({"0000000002000000116600000", "0000001001000000088700000", "0000001002000000027900000"}, IO.File.ReadAllLines(File))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 3")
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
 End Class

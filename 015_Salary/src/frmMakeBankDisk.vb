@@ -301,7 +301,6 @@ L0:
         Else
             DTPath = FolderBrowserDialogTextDBF.SelectedPath
         End If
-        DTPath = UCase(DTPath)
         ' curDate from the third character with the slashes removed, so yyyy/mm/dd gives a file
         ' named FLyymmdd.PAY.
         DSKpath = DTPath & "FL" & Replace(Mid(curDate, 3), "/", "", 1, -1, 0) & ".PAY"

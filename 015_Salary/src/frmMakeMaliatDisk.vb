@@ -436,7 +436,7 @@ LocalError:
 
         Dim dd As String
         Dim dirc As String = Text1.Text
-        dirc = UCase(dirc) & "\"
+        dirc = dirc & "\"
 
         dd = "WP.TXT"
 
@@ -497,7 +497,7 @@ LocalError:
 
         Dim dd As String
         Dim dirc As String = Text1.Text
-        dirc = UCase(dirc) & "\"
+        dirc = dirc & "\"
 
         dd = "WH" & TxtYeeaar.Text & txtMoonth.PadLeft(2, "0"c) & ".TXT"
         CreateCSVFile(rsQ91, IO.Path.Combine(dirc, dd), False)
@@ -517,7 +517,7 @@ LocalError:
         cnt1 = 0
         Dim dd As String
         Dim dirc As String = Text1.Text
-        dirc = UCase(dirc) & "\"
+        dirc = dirc & "\"
 
         dd = "WK" & TxtYeeaar.Text & txtMoonth.PadLeft(2, "0"c) & ".TXT"
         Dim DT2 As New DataTable
