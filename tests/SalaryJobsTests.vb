@@ -215,4 +215,36 @@ Public Class SalaryJobsTests
             IO.Directory.Delete(Dir, True)
         End Try
     End Sub
+
+    ' A final order for a new employee: job, unit, cost centre, pay items and calculation month typed in; a code that is no employee is refused.
+    <Fact>
+    Public Sub FinalOrderIsSavedForTheEmployee()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9954 Delete From P_SalaryOrderLast Where Pcode = 9954 " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (9954, N'رضا', N'نوري', 0, 0, 1) " &
+            "Delete From P_Base Where BaseType In (2, 4) And BaseCode = 9954 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9954, N'استخدام') " &
+            "Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (4, 9954, N'حسابدار') Delete From P_Chart Where DepCode = 9954 Insert Into P_Chart (DepCode, DepDesc) Values (9954, N'مالي') " &
+            "Delete From A_DetailClass Where ClassCode = 9954 Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9954, N'مراكز هزينه', 7) " &
+            "Delete From A_DetailAccIdent Where DetailAccCode = 9954 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9954, N'اداري', 9954)")
+        Dim Texts = OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
+                                                          Click(F, "m_new")
+                                                          Enter(F, "Pcode", "9958")
+                                                          Enter(F, "Pcode", "9954")
+                                                          CType(Box(F, "idOrderType"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9954"))
+                                                          CType(Box(F, "AstGroupCode"), ComboBox).SelectedIndex = 0
+                                                          CType(Box(F, "salaryType"), ComboBox).SelectedIndex = 0
+                                                          Enter(F, "JobCode", "9954")
+                                                          Enter(F, "Depcode", "9954")
+                                                          Enter(F, "CostCode", "9954")
+                                                          Box(F, "OrderDate").Text = "1405/01/05"
+                                                          Box(F, "ActDate").Text = "1405/01/01"
+                                                          Box(F, "CalcDate").Text = "1405/01"
+                                                          Box(F, "Sal1").Text = "70000000"
+                                                          Box(F, "Sal2").Text = "15000000"
+                                                          Members.Invoke(Box(F, "Sal2"), "OnLeave", EventArgs.Empty)
+                                                          Click(F, "m_Save")
+                                                      End Sub)
+        Assert.Equal({"كد پرسنلي معتبر وارد كنيد"}, Texts.ToArray)
+        Assert.Equal({"9954 70000000 15000000 0 1405 1 1405/01/01"}, Lines("Select O.CostCode, O.Sal1, O.Sal2, O.SalaryType, O.CalcYear, O.CalcMonth, O.ActDatestr From P_SalaryOrderLast O " &
+                     "Join P_Base J On J.idBase = O.idJobCode And J.BaseCode = 9954 Join P_Chart C On C.DepId = O.DepId And C.DepCode = 9954 Where O.Pcode = 9954"))
+    End Sub
 End Class
