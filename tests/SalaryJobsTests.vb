@@ -7,8 +7,9 @@ Public Class SalaryJobsTests
         Ui.Run(Sub() TestDb.LoggedIn())
     End Sub
 
-    ' Opens the screen of the ribbon button, hands it to Act (answering each message box, whose texts come back), then closes frmMain.
-    Friend Shared Function OnScreen(ByVal Tab As String, ByVal Button As String, ByVal Act As Action(Of Form)) As List(Of String)
+    ' Opens the screen of the ribbon button, hands it to Act (closing each message box, or with YesToAll answering its first button; their
+    ' texts come back), then closes frmMain.
+    Friend Shared Function OnScreen(ByVal Tab As String, ByVal Button As String, ByVal Act As Action(Of Form), Optional ByVal YesToAll As Boolean = False) As List(Of String)
         Dim Texts As New List(Of String)
         Ui.Run(Sub()
                    Dim M As New InvAcc.frmMain
@@ -18,10 +19,11 @@ Public Class SalaryJobsTests
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
                        Texts.AddRange(Dialogs.Answering(Sub() Btn.PerformClick()))
                        Dim F As Form = M.MdiChildren.Single
-                       Texts.AddRange(Dialogs.Answering(Sub()
-                                                            Application.DoEvents()
-                                                            Act(F)
-                                                        End Sub))
+                       Dim Acting As Action = Sub()
+                                                  Application.DoEvents()
+                                                  Act(F)
+                                              End Sub
+                       Texts.AddRange(If(YesToAll, Yes(Acting), Dialogs.Answering(Acting)))
                    Finally
                        M.Close()
                    End Try
@@ -216,35 +218,84 @@ Public Class SalaryJobsTests
         End Try
     End Sub
 
-    ' A final order for a new employee: job, unit, cost centre, pay items and calculation month typed in; a code that is no employee is refused.
-    <Fact>
-    Public Sub FinalOrderIsSavedForTheEmployee()
-        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9954 Delete From P_SalaryOrderLast Where Pcode = 9954 " &
-            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (9954, N'رضا', N'نوري', 0, 0, 1) " &
+    ' A person without order, and the order type, job, unit and cost centre an order names (entered on their own screens).
+    Private Shared Sub OrderBases(ByVal Pcode As Integer)
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = " & Pcode & " Delete From P_SalaryOrderLast Where Pcode = " & Pcode & " Delete From P_PreSalaryOrder Where Pcode = " & Pcode &
+            " Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (" & Pcode & ", N'رضا', N'نوري', 0, 0, 1) " &
             "Delete From P_Base Where BaseType In (2, 4) And BaseCode = 9954 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9954, N'استخدام') " &
             "Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (4, 9954, N'حسابدار') Delete From P_Chart Where DepCode = 9954 Insert Into P_Chart (DepCode, DepDesc) Values (9954, N'مالي') " &
             "Delete From A_DetailClass Where ClassCode = 9954 Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9954, N'مراكز هزينه', 7) " &
             "Delete From A_DetailAccIdent Where DetailAccCode = 9954 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9954, N'اداري', 9954)")
+    End Sub
+
+    ' Types an order for the person into the order screen and saves it.
+    Private Shared Sub TypeOrder(ByVal F As Form, ByVal Pcode As String)
+        Click(F, "m_new")
+        Enter(F, "Pcode", Pcode)
+        CType(Box(F, "idOrderType"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9954"))
+        CType(Box(F, "AstGroupCode"), ComboBox).SelectedIndex = 0
+        CType(Box(F, "salaryType"), ComboBox).SelectedIndex = 0
+        Enter(F, "JobCode", "9954")
+        Enter(F, "Depcode", "9954")
+        Enter(F, "CostCode", "9954")
+        Box(F, "OrderDate").Text = "1405/01/05"
+        Box(F, "ActDate").Text = "1405/01/01"
+        Box(F, "CalcDate").Text = "1405/01"
+        Box(F, "Sal1").Text = "70000000"
+        Box(F, "Sal2").Text = "15000000"
+        Members.Invoke(Box(F, "Sal2"), "OnLeave", EventArgs.Empty)
+        Click(F, "m_Save")
+    End Sub
+
+    ' A final order for a new employee: job, unit, cost centre, pay items and calculation month typed in; a code that is no employee is refused.
+    <Fact>
+    Public Sub FinalOrderIsSavedForTheEmployee()
+        OrderBases(9954)
         Dim Texts = OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
-                                                          Click(F, "m_new")
                                                           Enter(F, "Pcode", "9958")
-                                                          Enter(F, "Pcode", "9954")
-                                                          CType(Box(F, "idOrderType"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9954"))
-                                                          CType(Box(F, "AstGroupCode"), ComboBox).SelectedIndex = 0
-                                                          CType(Box(F, "salaryType"), ComboBox).SelectedIndex = 0
-                                                          Enter(F, "JobCode", "9954")
-                                                          Enter(F, "Depcode", "9954")
-                                                          Enter(F, "CostCode", "9954")
-                                                          Box(F, "OrderDate").Text = "1405/01/05"
-                                                          Box(F, "ActDate").Text = "1405/01/01"
-                                                          Box(F, "CalcDate").Text = "1405/01"
-                                                          Box(F, "Sal1").Text = "70000000"
-                                                          Box(F, "Sal2").Text = "15000000"
-                                                          Members.Invoke(Box(F, "Sal2"), "OnLeave", EventArgs.Empty)
-                                                          Click(F, "m_Save")
+                                                          TypeOrder(F, "9954")
                                                       End Sub)
         Assert.Equal({"كد پرسنلي معتبر وارد كنيد"}, Texts.ToArray)
         Assert.Equal({"9954 70000000 15000000 0 1405 1 1405/01/01"}, Lines("Select O.CostCode, O.Sal1, O.Sal2, O.SalaryType, O.CalcYear, O.CalcMonth, O.ActDatestr From P_SalaryOrderLast O " &
                      "Join P_Base J On J.idBase = O.idJobCode And J.BaseCode = 9954 Join P_Chart C On C.DepId = O.DepId And C.DepCode = 9954 Where O.Pcode = 9954"))
+    End Sub
+
+    ' Answers each message box of the action with its first button (Yes, OK), returning their texts.
+    Private Shared Function Yes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
+                                    Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                    B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    ' A draft order typed on the draft screen waits in P_PreSalaryOrder; approved (ticked, confirmed) it becomes the person's final order.
+    <Fact>
+    Public Sub DraftOrderIsApprovedIntoAFinalOrder()
+        OrderBases(9955)
+        OnScreen("حقوق و دستمزد", "حكم پيش نويس", Sub(F) TypeOrder(F, "9955"))
+        Assert.Equal({"70000000 1405 1"}, Lines("Select Sal1, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode = 9955"))
+        Dim Texts = OnScreen("پرسنلي", "تاييد احكام پيش نويس", Sub(F)
+                                                      Box(F, "Pcode1").Text = "9955"
+                                                      Box(F, "Pcode2").Text = "9955"
+                                                      Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                      Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                      Assert.Equal(2, G.Rows)
+                                                      G.SetCellCheck(1, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                                      Click(F, "CmdOk")
+                                                  End Sub, True)
+        Assert.Equal({"آيا احكام پيش نويسي را كه انتخاب كرده ايد, تاييد شوند؟", " براي 1 نفر تائيد احكام انجام شد"}, Texts.ToArray)
+        Assert.Equal({"70000000 15000000 1405 1"}, Lines("Select Sal1, Sal2, CalcYear, CalcMonth From P_SalaryOrderLast Where Pcode = 9955"))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9955")))
     End Sub
 End Class
