@@ -65,13 +65,14 @@ CREATE TABLE P_ActionSetup (
     f31L int NOT NULL DEFAULT 0, f32L int NOT NULL DEFAULT 0, f33L int NOT NULL DEFAULT 0, f34L int NOT NULL DEFAULT 0, f35L int NOT NULL DEFAULT 0, f36L int NOT NULL DEFAULT 0, f37L int NOT NULL DEFAULT 0, f38L int NOT NULL DEFAULT 0, f39L int NOT NULL DEFAULT 0, f40L int NOT NULL DEFAULT 0
 )
 GO
+-- DefWash is edited by no screen: its default expression takes no wash allowance from the file.
 IF OBJECT_ID('P_ActionSql') IS NULL
 CREATE TABLE P_ActionSql (
     Yeeaar nvarchar(200) NOT NULL DEFAULT '', Moonth nvarchar(200) NOT NULL DEFAULT '', Pcode nvarchar(200) NOT NULL DEFAULT '', [Work] nvarchar(200) NOT NULL DEFAULT '', [Over] nvarchar(200) NOT NULL DEFAULT '', Night nvarchar(200) NOT NULL DEFAULT '', DefWork nvarchar(200) NOT NULL DEFAULT '',
     VacWiths nvarchar(200) NOT NULL DEFAULT '', VacNons nvarchar(200) NOT NULL DEFAULT '', Absence nvarchar(200) NOT NULL DEFAULT '', Friday nvarchar(200) NOT NULL DEFAULT '', Disease nvarchar(200) NOT NULL DEFAULT '',
     Trafic nvarchar(200) NOT NULL DEFAULT '', Lunch nvarchar(200) NOT NULL DEFAULT '', DefLunch nvarchar(200) NOT NULL DEFAULT '', Mision nvarchar(200) NOT NULL DEFAULT '', PrePay nvarchar(200) NOT NULL DEFAULT '',
     Shift nvarchar(200) NOT NULL DEFAULT '', Seek nvarchar(200) NOT NULL DEFAULT '', IsCalc nvarchar(200) NOT NULL DEFAULT '', OverHoliday nvarchar(200) NOT NULL DEFAULT '', ShiftTime nvarchar(200) NOT NULL DEFAULT '',
-    NCOther1 nvarchar(200) NOT NULL DEFAULT '', NCOther2 nvarchar(200) NOT NULL DEFAULT '', NCOther3 nvarchar(200) NOT NULL DEFAULT '', DefWash nvarchar(200) NOT NULL DEFAULT ''
+    NCOther1 nvarchar(200) NOT NULL DEFAULT '', NCOther2 nvarchar(200) NOT NULL DEFAULT '', NCOther3 nvarchar(200) NOT NULL DEFAULT '', DefWash nvarchar(200) NOT NULL DEFAULT '0'
 )
 GO
 INSERT INTO P_ActionSetup (IsYMinText) SELECT 0 WHERE NOT EXISTS (SELECT * FROM P_ActionSetup)

@@ -18,6 +18,7 @@ Public Class SalaryJobsTests
                        Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
                        Texts.AddRange(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       If M.MdiChildren.Length <> 1 Then Throw New Exception(Button & ": " & String.Join(" | ", Texts))
                        Dim F As Form = M.MdiChildren.Single
                        Dim Acting As Action = Sub()
                                                   Application.DoEvents()
@@ -32,10 +33,10 @@ Public Class SalaryJobsTests
     End Function
 
     ' The control by its Name, or by the form's member of that name (screens whose controls carry no Name).
-    Friend Shared Function Box(ByVal F As Control, ByVal Name As String) As Control
+    Friend Shared Function Box(ByVal F As Control, ByVal Name As String) As Object
         Dim Found = F.Controls.Find(Name, True)
         If Found.Length > 0 Then Return Found(0)
-        Return CType(F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase).GetValue(F, Nothing), Control)
+        Return F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase).GetValue(F, Nothing)
     End Function
 
     ' Types the text into the box and presses Enter in it, as the user does.
@@ -44,6 +45,15 @@ Public Class SalaryJobsTests
         B.Text = Text
         Members.Invoke(B, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
+
+    ' A control the object keeps in a private field of its own or of a base class (the file dialog's name box and button).
+    Friend Shared Function Own(ByVal O As Object, ByVal Name As String) As Object
+        Dim T As Type = O.GetType
+        Do Until T.GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) IsNot Nothing
+            T = T.BaseType
+        Loop
+        Return T.GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(O)
+    End Function
 
     Friend Shared Sub Click(ByVal F As Control, ByVal Name As String)
         CType(Box(F, Name), Button).PerformClick()
@@ -297,5 +307,48 @@ Public Class SalaryJobsTests
         Assert.Equal({"آيا احكام پيش نويسي را كه انتخاب كرده ايد, تاييد شوند؟", " براي 1 نفر تائيد احكام انجام شد"}, Texts.ToArray)
         Assert.Equal({"70000000 15000000 1405 1"}, Lines("Select Sal1, Sal2, CalcYear, CalcMonth From P_SalaryOrderLast Where Pcode = 9955"))
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9955")))
+    End Sub
+
+    ' The attendance file: its field widths (Config "فرمت فایلTEXT") and expressions (Config "عبارات ورود كاركرد از فايل") set as the user types them,
+    ' then a file with two employees' lines is read and moved into their work days of the month typed.
+    <Fact>
+    Public Sub AttendanceFileIsReadIntoTheWorkDays()
+        TwoEmployees()
+        Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "action" & Process.GetCurrentProcess.Id & ".txt")
+        IO.File.WriteAllLines(File, {"09951227010000", "09952227000016"})
+        Try
+            OnScreen("پيكربندي", "فرمت فایلTEXT", Sub(F)
+                                                     For Each B In {"IsYMinText", "HourORMinute", "Header", "RecordLen", "f5L", "f6L", "f7L", "f8L", "f9L", "f10L", "f11L", "f12L", "f13L", "f14L", "f15L", "f16L", "f17L", "f18L", "f19L", "f20L"}
+                                                         Box(F, B).Text = "0"
+                                                     Next
+                                                     Box(F, "HourORMinute").Text = "1"
+                                                     Box(F, "f1L").Text = "5" : Box(F, "f2L").Text = "3" : Box(F, "f3L").Text = "3" : Box(F, "f4L").Text = "3"
+                                                     Click(F, "cmdUpdate")
+                                                 End Sub)
+            OnScreen("پيكربندي", "عبارات ورود كاركرد از فايل", Sub(F)
+                                                                  For Each B In {"Yeeaar", "Moonth", "Night", "DefWork", "VacWiths", "VacNons", "Friday", "Disease", "Trafic", "Lunch", "DefLunch", "Mision", "PrePay", "Shift", "Seek", "IsCalc", "OverHoliday", "ShiftTime"}
+                                                                      Box(F, B).Text = "0"
+                                                                  Next
+                                                                  Box(F, "Pcode").Text = "c1" : Box(F, "Work").Text = "c2" : Box(F, "Over").Text = "c3" : Box(F, "Absence").Text = "c4"
+                                                                  Click(F, "cmdUpdate")
+                                                              End Sub)
+            Dim Info As String = ""
+            OnScreen("پرسنلي", "خواندن اطلاعات كاركرد از پرونده -جديد", Sub(F)
+                                                                           Box(F, "yeeaar").Text = "1405"
+                                                                           Box(F, "Moonth").Text = "1"
+                                                                           Dim Dlg = Box(F, "ExpDlg")
+                                                                           Dialogs.Answering(Of Form)(Sub() Click(F, "CmdRet"), Sub(D)
+                                                                                                                                  CType(Own(Dlg, "fileNameComboBox"), Control).Text = File
+                                                                                                                                  CType(Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                                                                              End Sub)
+                                                                           Click(F, "m_Save")
+                                                                           Info = Box(F, "InfLabel").Text
+                                                                       End Sub, True)
+            Assert.Equal("اطلاعات كاركرد براي  2  نفر منتقل شد", Info)
+            Assert.Equal({"9951 227.33 10 0", "9952 211.33 0 16"}, Lines("Select Pcode, Round([Work], 2), [Over], absence From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            IO.File.Delete(File)
+            SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
+        End Try
     End Sub
 End Class
