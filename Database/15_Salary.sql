@@ -9,7 +9,7 @@ CREATE TABLE P_Personel (
     idBankCode int NULL, idGradecode int NULL, idGradField int NULL, idWayCode int NULL,
     idGradCode int NULL, idSoldCode int NULL, idLeaveCause int NULL, ShiftTemp int NULL,
     EmpType smallint NULL, Karmand smallint NULL, ShiftCode smallint NULL, InsurNo nvarchar(20) NULL,
-    Bdate nvarchar(10) NULL, BDatestr nvarchar(10) NULL, EmployDatestr nvarchar(10) NULL, PayBeforeTaxDate nvarchar(10) NULL,
+    Bdate nvarchar(10) NULL, BDatestr nvarchar(10) NULL, EmployDatestr nvarchar(10) NULL, EmployDate int NOT NULL DEFAULT 0, PayBeforeTaxDate nvarchar(10) NULL,
     Mariage smallint NULL, Sex smallint NULL, ChildNo int NULL, Boy int NULL, Girl int NULL,
     PayBeforeTax float NULL, Lunch float NULL, DefLunch float NULL, TraficAmnt float NULL, DefWash float NULL,
     rtbOverMonth int NULL, rtbDate int NULL, OverRate float NULL, BPlace nvarchar(50) NULL, Address nvarchar(250) NULL,
@@ -148,9 +148,12 @@ CREATE TABLE P_Fish (
 GO
 CREATE TABLE P_Advance (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, Advance float NULL, AstAccCred int NULL, DetailAccCred int NULL, DocYear int NULL, DocNo int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
-CREATE TABLE P_PGift (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, Gift3 float NULL, NTax float NULL, Tax float NULL, GiftPay float NULL, DocYear int NULL, DocNo int NULL, PRIMARY KEY (Yeeaar, Pcode))
+-- CostCode and AstGroupCode from the order in force; DebtAst, CredAst, CredDetail: the voucher's accounts as frmMakeDoc stores them.
+CREATE TABLE P_PGift (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, Gift3 float NULL, NTax float NULL, Tax float NULL, GiftPay float NULL, DocYear int NULL, DocNo int NULL,
+    CostCode int NULL, AstGroupCode int NULL, DebtAst int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Pcode))
 GO
-CREATE TABLE P_BuyCost (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, CostAmount float NULL, EndType smallint NULL, DocYear int NULL, DocNo int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
+CREATE TABLE P_BuyCost (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, CostAmount float NULL, EndType smallint NULL, DocYear int NULL, DocNo int NULL,
+    CostCode int NULL, AstGroupCode int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
 CREATE TABLE P_BuyRVac (Flg bit NULL, Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDayYear float NULL, FixSalary float NULL, RVacAmount float NULL, RVacPrice float NULL, DocYear int NULL, DocNo int NULL, CredAst int NULL, CredDetail int NULL, OrderId int NULL, CostCode int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
@@ -287,8 +290,8 @@ CREATE PROCEDURE P_GI_002 @Y int, @M int, @Max float, @TaxFree float, @Round int
 AS
 BEGIN
     DELETE FROM P_PGift WHERE Yeeaar = @Y
-    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, ActDay, FixSalary)
-    SELECT @Y, @M, P.Pcode,
+    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, CostCode, AstGroupCode, ActDay, FixSalary)
+    SELECT @Y, @M, P.Pcode, O.CostCode, O.AstGroupCode,
            CASE WHEN @DayBasis = 0 THEN ISNULL((SELECT SUM(F.WorkDays) FROM P_Fish F WHERE F.Pcode = P.Pcode AND F.Yeeaar = @Y), 0) ELSE 365 END,
            CASE WHEN @Basis = 0 THEN ISNULL(O.Sal1, 0) ELSE ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0) END
     FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
@@ -312,8 +315,8 @@ CREATE PROCEDURE P_BuyCostCalc @Y int, @M int, @EndType int, @EndDate int, @EmpT
 AS
 BEGIN
     DELETE FROM P_BuyCost WHERE Yeeaar = @Y AND Moonth = @M
-    INSERT INTO P_BuyCost (Yeeaar, Moonth, Pcode, ActDay, FixSalary, EndType)
-    SELECT @Y, @M, P.Pcode, ISNULL(P.TotalWork, 0) / 7.334 - ISNULL(P.totalBuyWork, 0), ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0), @EndType
+    INSERT INTO P_BuyCost (Yeeaar, Moonth, Pcode, CostCode, AstGroupCode, ActDay, FixSalary, EndType)
+    SELECT @Y, @M, P.Pcode, O.CostCode, O.AstGroupCode, ISNULL(P.TotalWork, 0) / 7.334 - ISNULL(P.totalBuyWork, 0), ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0), @EndType
     FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
     WHERE P.idLeaveCause IS NULL AND (@EmpType < 0 OR P.EmpType = @EmpType)
       AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
@@ -576,4 +579,98 @@ INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'IdelIns', N'بيمه بيك�
 INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'Tax', N'ماليات')
 INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'Advance', N'مساعده')
 INSERT INTO p_DSalaryAcc2 (FName, FNamef) VALUES (N'NetPay', N'خالص پرداختي')
+GO
+-- Leave balances to pay out in a month (frmRVacInsertUpdate, grid column order): the stored P_BuyRVac row, else for each active person with an
+-- order in force the remaining leave hours (P_Personel.RVac) at the hourly wage of the order's fixed pay over 220 hours, and the days worked
+-- in the year so far.
+CREATE FUNCTION P_fnRVac (@Y int, @M int)
+RETURNS TABLE
+AS
+RETURN (SELECT CAST(ISNULL(R.Flg, 0) AS bit) AS Flg, P.Pcode, P.Lname + ' ' + P.Fname AS family,
+               ISNULL(R.ActDayYear, ISNULL((SELECT SUM(F.WorkDays) FROM P_Fish F WHERE F.Pcode = P.Pcode AND F.Yeeaar = @Y AND F.Moonth <= @M), 0)) AS ActDayYear,
+               ISNULL(R.RVacAmount, P.RVac) AS RVacAmount, ISNULL(R.FixSalary, S.Fix) AS FixSalary, ROUND(ISNULL(R.FixSalary, S.Fix) / 220, 6) AS HSalary,
+               ISNULL(R.RVacPrice, ROUND(P.RVac * S.Fix / 220, 0)) AS RVacPrice,
+               CASE WHEN R.DocNo IS NOT NULL THEN CAST(R.DocNo AS nvarchar(10)) + '/' + CAST(R.DocYear AS nvarchar(4)) END AS DocNoDocYear,
+               ISNULL(R.OrderId, O.OrderId) AS OrderId, ISNULL(R.CostCode, O.CostCode) AS CostCode, 1 AS Wrate, @Y AS Yeeaar, @M AS Moonth
+        FROM P_Personel P
+        JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
+        JOIN (SELECT OrderId, ISNULL(Sal1,0)+ISNULL(Sal2,0)+ISNULL(Sal3,0)+ISNULL(Sal4,0)+ISNULL(Sal5,0)+ISNULL(Sal6,0)+ISNULL(Sal7,0)+ISNULL(Sal8,0)+ISNULL(Sal9,0)+ISNULL(Sal10,0)+ISNULL(Sal11,0)+ISNULL(Sal12,0) AS Fix FROM P_SalaryOrderLast) S ON S.OrderId = O.OrderId
+        LEFT JOIN P_BuyRVac R ON R.Pcode = P.Pcode AND R.Yeeaar = @Y AND R.Moonth = @M
+        WHERE P.idLeaveCause IS NULL)
+GO
+-- Bonus, severance and leave-balance vouchers (604, 605, 606): the month's rows linked to their voucher, as PF41_V2 for the payslips.
+CREATE VIEW P_GiftDoc AS
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_PGift F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+GO
+CREATE VIEW P_BuyDoc AS
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_BuyCost F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+GO
+-- frmMakeDoc_costing's name for the severance voucher.
+CREATE VIEW P_CostDoc AS
+SELECT * FROM P_BuyDoc
+GO
+CREATE VIEW P_BuyRVacDoc AS
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_BuyRVac F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+GO
+-- Bonus voucher lines: the bonus debited on the account frmMakeDoc stored (else the cost group's Gift3 account of p_DSalaryAcc1) by cost
+-- centre; the pay credited on the stored account (else the net pay account of p_DSalaryAcc2) to the stored detail or else to each person;
+-- the tax on the salary voucher's tax account.
+CREATE PROCEDURE P_Doc_Gift_Create @Y int, @M int
+AS
+BEGIN
+    DECLARE @Art nvarchar(100)
+    SET @Art = N'عيدي ' + CAST(@Y AS nvarchar(4))
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice)
+    SELECT ISNULL(NULLIF(G.DebtAst, 0), A.Ast), NULLIF(G.CostCode, 0), @Art, SUM(G.Gift3)
+    FROM P_PGift G LEFT JOIN p_DSalaryAcc1 A ON A.FName = N'Gift3' AND A.AstGroupCode = ISNULL(G.AstGroupCode, 1)
+    WHERE G.Yeeaar = @Y AND G.Moonth = @M GROUP BY ISNULL(NULLIF(G.DebtAst, 0), A.Ast), NULLIF(G.CostCode, 0)
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, CredPrice)
+    SELECT ISNULL(NULLIF(G.CredAst, 0), A.Ast), ISNULL(NULLIF(G.CredDetail, 0), G.Pcode), @Art, SUM(G.GiftPay)
+    FROM P_PGift G LEFT JOIN p_DSalaryAcc2 A ON A.FName = N'NetPay'
+    WHERE G.Yeeaar = @Y AND G.Moonth = @M GROUP BY ISNULL(NULLIF(G.CredAst, 0), A.Ast), ISNULL(NULLIF(G.CredDetail, 0), G.Pcode)
+    INSERT INTO P_DDocItemp (AstAccCode, ArticleDesc, CredPrice)
+    SELECT A.Ast, N'ماليات ' + @Art, SUM(G.Tax) FROM P_PGift G JOIN p_DSalaryAcc2 A ON A.FName = N'Tax' WHERE G.Yeeaar = @Y AND G.Moonth = @M GROUP BY A.Ast
+    DELETE FROM P_DDocItemp WHERE DebtPrice = 0 AND CredPrice = 0
+END
+GO
+-- Severance voucher lines: the amount debited on the cost group's CostAmount account (p_DSalaryAcc1) by cost centre, credited on the account
+-- frmMakeDoc stored (else the net pay account) to the stored detail or else to each person.
+CREATE PROCEDURE P_Doc_BuyCost_Create @Y int, @M int
+AS
+BEGIN
+    DECLARE @Art nvarchar(100)
+    SET @Art = N'بازخريد سنوات ' + CAST(@M AS nvarchar(2)) + N'/' + CAST(@Y AS nvarchar(4))
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice)
+    SELECT A.Ast, NULLIF(B.CostCode, 0), @Art, SUM(B.CostAmount)
+    FROM P_BuyCost B LEFT JOIN p_DSalaryAcc1 A ON A.FName = N'CostAmount' AND A.AstGroupCode = ISNULL(B.AstGroupCode, 1)
+    WHERE B.Yeeaar = @Y AND B.Moonth = @M GROUP BY A.Ast, NULLIF(B.CostCode, 0)
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, CredPrice)
+    SELECT ISNULL(NULLIF(B.CredAst, 0), A.Ast), ISNULL(NULLIF(B.CredDetail, 0), B.Pcode), @Art, SUM(B.CostAmount)
+    FROM P_BuyCost B LEFT JOIN p_DSalaryAcc2 A ON A.FName = N'NetPay'
+    WHERE B.Yeeaar = @Y AND B.Moonth = @M GROUP BY ISNULL(NULLIF(B.CredAst, 0), A.Ast), ISNULL(NULLIF(B.CredDetail, 0), B.Pcode)
+    DELETE FROM P_DDocItemp WHERE DebtPrice = 0 AND CredPrice = 0
+END
+GO
+-- Leave-balance voucher lines: the ticked rows' price debited on the RVacPrice account of their order's cost group by cost centre, credited
+-- as the severance voucher does.
+CREATE PROCEDURE P_Doc_RVac_Create @Y int, @M int
+AS
+BEGIN
+    DECLARE @Art nvarchar(100)
+    SET @Art = N'ذخيره مرخصي ' + CAST(@M AS nvarchar(2)) + N'/' + CAST(@Y AS nvarchar(4))
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice)
+    SELECT A.Ast, NULLIF(R.CostCode, 0), @Art, SUM(R.RVacPrice)
+    FROM P_BuyRVac R LEFT JOIN P_SalaryOrderLast O ON O.OrderId = R.OrderId LEFT JOIN p_DSalaryAcc1 A ON A.FName = N'RVacPrice' AND A.AstGroupCode = ISNULL(O.AstGroupCode, 1)
+    WHERE R.Yeeaar = @Y AND R.Moonth = @M AND R.Flg = 1 GROUP BY A.Ast, NULLIF(R.CostCode, 0)
+    INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, CredPrice)
+    SELECT ISNULL(NULLIF(R.CredAst, 0), A.Ast), ISNULL(NULLIF(R.CredDetail, 0), R.Pcode), @Art, SUM(R.RVacPrice)
+    FROM P_BuyRVac R LEFT JOIN p_DSalaryAcc2 A ON A.FName = N'NetPay'
+    WHERE R.Yeeaar = @Y AND R.Moonth = @M AND R.Flg = 1 GROUP BY ISNULL(NULLIF(R.CredAst, 0), A.Ast), ISNULL(NULLIF(R.CredDetail, 0), R.Pcode)
+    DELETE FROM P_DDocItemp WHERE DebtPrice = 0 AND CredPrice = 0
+END
+GO
+-- The debit accounts of the bonus, severance and leave-balance vouchers, set per cost group on 014's salary voucher accounts screen.
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'Gift3', 1, N'عيدي')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'CostAmount', 1, N'بازخريد سنوات')
+INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'RVacPrice', 1, N'ذخيره مرخصي')
 GO

@@ -351,4 +351,106 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
         End Try
     End Sub
+
+    ' Accounts the payroll vouchers post to: expense 81101 for the bonus, severance and leave debits (014's salary voucher accounts), pay 31101, tax 31201.
+    Private Shared Sub VoucherAccounts()
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31201, N'بيمه و ماليات پرداختني', 312 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31201) " &
+                        "Update p_DSalaryAcc1 Set Ast = 81101 Where FName In (N'Gift3', N'CostAmount', N'RVacPrice') Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax' Update p_DSalaryAcc2 Set Ast = 31101 Where FName = N'NetPay'")
+    End Sub
+
+    ' The lines of the voucher the rows of Table for the month point to, with the employees' own lines and the debit and credit totals.
+    Private Shared Function Voucher(ByVal Table As String, ByVal Month As Integer) As String()
+        Dim No = TestDb.Scalar("Select Max(DocNo) From " & Table & " Where Yeeaar = 1405 And Moonth = " & Month)
+        Assert.False(IsDBNull(No), Table & " has no voucher")
+        Return Lines("Select AstAccCode, DetailAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " And DetailAccCode In (9951, 9952) Order By DetailAccCode").
+            Concat(Lines("Select Sum(DebtPrice) - Sum(CredPrice), Max(D.DocOpCode) From A_AccDocItems I Join A_AccDocuments D On D.FinancYear = I.FinancYear And D.TempDocNo = I.TempDocNo Where I.FinancYear = N'1405' And I.TempDocNo = " & No)).ToArray
+    End Function
+
+    ' Leave balance: the hours typed on the work and leave correction screen are priced on the payout screen at the order's hourly wage,
+    ' the ticked row is stored, and its voucher (606) posts it from the leave account to the employee.
+    <Fact>
+    Public Sub LeaveBalancePayoutAndItsVoucher()
+        TwoEmployees()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_BuyRVac Where Yeeaar = 1405 And Moonth = 4")
+        OnScreen("حقوق و دستمزد", "اصلاح كاركرد و مرخصي", Sub(F)
+                                                               Enter(F, "Pcode", "9951")
+                                                               Box(F, "txtrvac").Text = "16"
+                                                               Click(F, "cmdsave")
+                                                           End Sub)
+        OnScreen("حقوق و دستمزد", "فرم اصلاح مانده مرخصی", Sub(F)
+                                                               CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 3
+                                                               Click(F, "cmdRetrieve")
+                                                               Dim G = CType(Box(F, "vsfQ_RVac"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                               Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 2) = "9951")
+                                                               G.set_Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpChecked, R, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                                               Click(F, "cmdSave")
+                                                           End Sub)
+        Assert.Equal({"16 100000000 7272727"}, Lines("Select RVacAmount, FixSalary, RVacPrice From P_BuyRVac Where Yeeaar = 1405 And Moonth = 4 And Pcode = 9951"))
+        Dim Texts = OnScreen("حقوق و دستمزد", "سند ذخيره مرخصي", Sub(F)
+                                                                 F.Controls.Find("Yeeaar", True).Single.Text = "1405"
+                                                                 CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 3
+                                                                 Click(F, "m_save")
+                                                             End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9951 0 7272727", "0 606"}, Voucher("P_BuyRVac", 4))
+    End Sub
+
+    ' Severance: the service hours typed on the tax correction screen give a year of service, the group calculation pays a month's fixed pay
+    ' for it, and the severance voucher (605) posts it to the employee.
+    <Fact>
+    Public Sub SeveranceIsCalculatedAndItsVoucherWritten()
+        TwoEmployees()
+        VoucherAccounts()
+        OnScreen("حقوق و دستمزد", "اصلاح اطلاعات مالياتي", Sub(F)
+                                                                Enter(F, "Pcode", "9952")
+                                                                Box(F, "txtTotalWork").Text = "2676.91"
+                                                                Click(F, "cmdsave")
+                                                            End Sub)
+        Dim Texts = OnScreen("حقوق و دستمزد", "محاسبه بازخريد سنوات گروهي", Sub(F)
+                                                                            Box(F, "Yeeaar").Text = "1405"
+                                                                            CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 4
+                                                                            Click(F, "m_save")
+                                                                        End Sub, True)
+        Assert.Contains("پايان محاسبات", Texts)
+        Assert.Equal({"9951 0", "9952 60000000"}, Lines("Select Pcode, CostAmount From P_BuyCost Where Yeeaar = 1405 And Moonth = 5 And Pcode In (9951, 9952) Order By Pcode"))
+        Texts = OnScreen("حقوق و دستمزد", "صدور سند بازخريد", Sub(F)
+                                                              Box(F, "Yeeaar").Text = "1405"
+                                                              CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 4
+                                                              Click(F, "m_Save")
+                                                          End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9952 0 60000000", "0 605"}, Voucher("P_BuyCost", 5))
+    End Sub
+
+    ' Bonus: the year's bonus on the whole fixed pay for a full year of service, taxed above the tax-free amount; its voucher (604) posts
+    ' the bonus to the account typed, the pay to each employee and the tax to the tax account.
+    <Fact>
+    Public Sub BonusIsCalculatedAndItsVoucherWritten()
+        TwoEmployees()
+        VoucherAccounts()
+        Dim Texts = OnScreen("حقوق و دستمزد", "محاسبه عيدي", Sub(F)
+                                                             Box(F, "yeeaar").Text = "1405"
+                                                             CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                             CType(Box(F, "OptAll"), RadioButton).Checked = True
+                                                             CType(Box(F, "OptCalcTypeEmp"), RadioButton).Checked = True
+                                                             Box(F, "MaxGift").Text = "0"
+                                                             Box(F, "MaxTax").Text = "100000000"
+                                                             Click(F, "m_save")
+                                                         End Sub, True)
+        Assert.Contains(" محاسبات عيدي با موفقيت انجام شد", Texts)
+        Assert.Equal({"9951 200000000 10000000 190000000", "9952 120000000 2000000 118000000"}, Lines("Select Pcode, Gift3, Tax, GiftPay From P_PGift Where Yeeaar = 1405 And Pcode In (9951, 9952) Order By Pcode"))
+        Texts = OnScreen("حقوق و دستمزد", "سند عيدي", Sub(F)
+                                                      F.Controls.Find("Yeeaar", True).Single.Text = "1405"
+                                                      CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                      Box(F, "AstDebt").Text = "81101"
+                                                      Box(F, "AstCred").Text = "31101"
+                                                      Box(F, "DetailCred").Text = "0"
+                                                      Click(F, "m_save")
+                                                  End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
+    End Sub
 End Class

@@ -47,6 +47,8 @@ Friend Class frmMakeDoc
     Private Sub frmMakeDoc_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim pCredAst, pDebtAst, nCredDtl, nDebtDtl As String
         Dim RsMonth, RsConst As DataTable
+        ' The latest calculated month's rows (the bonus, severance or leave accounts last stored), kept apart from Pub1.rsConfig (Z_Config).
+        Dim RsLast As DataView
 
 
         System.Windows.Forms.Application.DoEvents()
@@ -138,12 +140,12 @@ Friend Class frmMakeDoc
                     RsMonth = SQLLib.SelectX(" select isnull(Max(Moonth),0) As Moonth From P_Pgift where Yeeaar= " & YearNumber(), , , , 1)
 
                     If RsMonth.Rows(0)("Moonth") > 0 Then
-                        Pub1.rsConfig = New DataView(SQLLib.UseX("P_Pgift ", " Yeeaar =  " & YearNumber() & " And Moonth = " & RsMonth.Rows(0)("Moonth")))
-                        If Pub1.rsConfig.Count > 0 Then
-                            pCredAst = Tools.NullCheck(Pub1.rsConfig(0)("CredAst"), 0)
-                            pDebtAst = Tools.NullCheck(Pub1.rsConfig(0)("DebtAst"), 0)
-                            nCredDtl = Tools.NullCheck(Pub1.rsConfig(0)("CredDetail"), 0)
-                            nDebtDtl = Tools.NullCheck(Pub1.rsConfig(0)("CostCode"), 0)
+                        RsLast = New DataView(SQLLib.UseX("P_Pgift ", " Yeeaar =  " & YearNumber() & " And Moonth = " & RsMonth.Rows(0)("Moonth")))
+                        If RsLast.Count > 0 Then
+                            pCredAst = Tools.NullCheck(RsLast(0)("CredAst"), 0)
+                            pDebtAst = Tools.NullCheck(RsLast(0)("DebtAst"), 0)
+                            nCredDtl = Tools.NullCheck(RsLast(0)("CredDetail"), 0)
+                            nDebtDtl = Tools.NullCheck(RsLast(0)("CostCode"), 0)
                         End If
                     End If
 
@@ -151,26 +153,26 @@ Friend Class frmMakeDoc
                     RsMonth = SQLLib.SelectX(" select isnull(Max(Moonth),0) As Moonth From P_BuyCost where Yeeaar= " & YearNumber(), , , , 1)
 
                     If RsMonth.Rows(0)("Moonth") > 0 Then
-                        Pub1.rsConfig = New DataView(SQLLib.UseX("P_BuyCost ", " Yeeaar =  " & YearNumber() & " And Moonth = " & RsMonth.Rows(0)("Moonth")))
-                        If Pub1.rsConfig.Count > 0 Then
-                            pCredAst = Tools.NullCheck(Pub1.rsConfig(0)("CredAst"), 0)
+                        RsLast = New DataView(SQLLib.UseX("P_BuyCost ", " Yeeaar =  " & YearNumber() & " And Moonth = " & RsMonth.Rows(0)("Moonth")))
+                        If RsLast.Count > 0 Then
+                            pCredAst = Tools.NullCheck(RsLast(0)("CredAst"), 0)
                             ' Buyback and leave-balance vouchers keep no debit account here. Their
                             ' save updates write only the credit fields.
                             pDebtAst = 0
-                            nCredDtl = Tools.NullCheck(Pub1.rsConfig(0)("CredDetail"), 0)
-                            nDebtDtl = Tools.NullCheck(Pub1.rsConfig(0)("CostCode"), 0)
+                            nCredDtl = Tools.NullCheck(RsLast(0)("CredDetail"), 0)
+                            nDebtDtl = Tools.NullCheck(RsLast(0)("CostCode"), 0)
                         End If
                     End If
                 Case Doc_Type.RVac_Type
                     RsMonth = SQLLib.SelectX(" select isnull(Max(Moonth),0) As Moonth From P_BuyRVac where Yeeaar= " & YearNumber(), , , , 1)
 
                     If RsMonth.Rows(0)("Moonth") > 0 Then
-                        Pub1.rsConfig = New DataView(SQLLib.UseX("P_BuyRVac ", " Yeeaar =  " & YearNumber() & " And Moonth = " & RsMonth.Rows(0)("Moonth")))
-                        If Pub1.rsConfig.Count > 0 Then
-                            pCredAst = Tools.NullCheck(Pub1.rsConfig(0)("CredAst"), 0)
+                        RsLast = New DataView(SQLLib.UseX("P_BuyRVac ", " Yeeaar =  " & YearNumber() & " And Moonth = " & RsMonth.Rows(0)("Moonth")))
+                        If RsLast.Count > 0 Then
+                            pCredAst = Tools.NullCheck(RsLast(0)("CredAst"), 0)
                             pDebtAst = 0
-                            nCredDtl = Tools.NullCheck(Pub1.rsConfig(0)("CredDetail"), 0)
-                            nDebtDtl = Tools.NullCheck(Pub1.rsConfig(0)("CostCode"), 0)
+                            nCredDtl = Tools.NullCheck(RsLast(0)("CredDetail"), 0)
+                            nDebtDtl = Tools.NullCheck(RsLast(0)("CostCode"), 0)
                         End If
                     End If
 
