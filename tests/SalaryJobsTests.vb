@@ -453,4 +453,44 @@ Public Class SalaryJobsTests
         Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
         Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
     End Sub
+
+    ' Types a grid cell as a user does: selects it, starts its editor, writes, ends the edit.
+    Friend Shared Sub TypeCell(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    ' Advances of a month: calculated as a percentage of the order's fixed pay for the staff who take them (a second run is refused),
+    ' one edited on the correction screen, then all taken back.
+    <Fact>
+    Public Sub AdvanceIsCalculatedEditedAndTakenBack()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Advance Where Yeeaar = 1405 And Moonth = 7")
+        Dim Calc = Sub(F As Form)
+                       Box(F, "yeeaar").Text = "1405"
+                       CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                       Box(F, "Text1").Text = "30"
+                       Click(F, "m_save")
+                   End Sub
+        Assert.Equal("محاسبه با موفقيت انجام شد", OnScreen("حقوق و دستمزد", "محاسبه مساعده كاركنان", Calc).Last)
+        Assert.Equal({"9951 30000000"}, Lines("Select Pcode, Advance From P_Advance Where Yeeaar = 1405 And Moonth = 7 And Pcode In (9951, 9952)"))
+        Assert.Equal("  مساعده  ماه 1405/7  محاسبه شده است ", OnScreen("حقوق و دستمزد", "محاسبه مساعده كاركنان", Calc).Last)
+        OnScreen("حقوق و دستمزد", "فرم اصلاح مساعده", Sub(F)
+                                                          Box(F, "Yeeaar").Text = "1405"
+                                                          CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                                                          Click(F, "cmdRetreive")
+                                                          Dim G = CType(Box(F, "fgAdvance"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                          TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9951"), 4, "25000000")
+                                                          Click(F, "CmdSave")
+                                                      End Sub)
+        Assert.Equal({"9951 25000000"}, Lines("Select Pcode, Advance From P_Advance Where Yeeaar = 1405 And Moonth = 7 And Pcode In (9951, 9952)"))
+        OnScreen("حقوق و دستمزد", "برگشت مساعده", Sub(F)
+                                                    Box(F, "yeeaar").Text = "1405"
+                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                                                    Click(F, "m_save")
+                                                End Sub, True)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Advance Where Yeeaar = 1405 And Moonth = 7")))
+    End Sub
 End Class
