@@ -493,4 +493,23 @@ Public Class SalaryJobsTests
                                                 End Sub, True)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Advance Where Yeeaar = 1405 And Moonth = 7")))
     End Sub
+
+    ' A base list (banks): two rows added and typed, saved into P_Base under the list's kind; one of them deleted again.
+    <Fact>
+    Public Sub BaseListAddsAndDeletesRows()
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode In (9961, 9962)")
+        OnScreen("حقوق و دستمزد", "بانكها", Sub(F)
+                                              Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                              For Each Bank In {"9961 بانك ملت", "9962 بانك تجارت"}
+                                                  Click(F, "_Command1_3")
+                                                  TypeCell(G, G.Rows - 1, 0, Bank.Split(" "c)(0))
+                                                  TypeCell(G, G.Rows - 1, 1, Bank.Substring(5))
+                                              Next
+                                              Click(F, "_Command1_1")
+                                              G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 0) = "9962")
+                                              Click(F, "_Command1_4")
+                                              Click(F, "_Command1_1")
+                                          End Sub)
+        Assert.Equal({"9961 بانك ملت"}, Lines("Select BaseCode, BaseDesc From P_Base Where BaseType = 9 And BaseCode In (9961, 9962)"))
+    End Sub
 End Class
