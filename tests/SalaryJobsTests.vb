@@ -512,4 +512,52 @@ Public Class SalaryJobsTests
                                           End Sub)
         Assert.Equal({"9961 بانك ملت"}, Lines("Select BaseCode, BaseDesc From P_Base Where BaseType = 9 And BaseCode In (9961, 9962)"))
     End Sub
+
+    ' The base rate table: a group added with its daily wage and base pay, then its daily wage edited.
+    <Fact>
+    Public Sub BaseRateTableAddsAndEditsAGroup()
+        SQLLib.ExecuteX("Delete From P_BaseRate Where [Group] = 99")
+        Dim G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing
+        OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
+                                                       G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                       Click(F, "_Command1_3")
+                                                       TypeCell(G, G.Rows - 1, 3, "99")
+                                                       TypeCell(G, G.Rows - 1, 2, "1000000")
+                                                       TypeCell(G, G.Rows - 1, 1, "30000000")
+                                                       TypeCell(G, G.Rows - 1, 0, "0")
+                                                       Click(F, "_Command1_1")
+                                                   End Sub)
+        Assert.Equal({"1000000 30000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 99"))
+        OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
+                                                       G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                       TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 3) = "99"), 2, "1200000")
+                                                       Click(F, "_Command1_1")
+                                                   End Sub)
+        Assert.Equal({"1200000 30000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 99"))
+    End Sub
+
+    ' Separation: an employee is separated with a cause, date and month (a year left at 0 is refused first), then the separation is undone.
+    <Fact>
+    Public Sub SeparationIsRecordedAndUndone()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9956 Insert Into P_Personel (Pcode, Fname, Lname, IdNo, EmpType) Values (9956, N'سارا', N'مرادي', N'', 1) " &
+                        "Delete From P_Base Where BaseType = 3 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (3, 9956, N'استعفا')")
+        Dim Cause = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 3 And BaseCode = 9956"))
+        Dim Texts = OnScreen("حقوق و دستمزد", "انفصال از خدمت", Sub(F)
+                                                                 Enter(F, "Pcode", "9956")
+                                                                 Box(F, "LeaveDate").Text = "1405/06/31"
+                                                                 CType(Box(F, "LeaveCause"), ComboBox).SelectedValue = Cause
+                                                                 CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 5
+                                                                 Click(F, "m_Cut")
+                                                                 Box(F, "txtYear").Text = "1405"
+                                                                 Click(F, "m_Cut")
+                                                             End Sub, True)
+        Assert.Equal({"سال صحيح را مشخص كنيد", "ايا اين پرسنل از خدمت منفصل شده است"}, Texts.ToArray)
+        Assert.Equal({Cause & " 1405 6"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
+        Assert.Equal(CInt(TestDb.Scalar("Select dbo.DtoN(N'1405/06/31')")), CInt(TestDb.Scalar("Select LeaveDate From P_Personel Where Pcode = 9956")))
+        OnScreen("حقوق و دستمزد", "انفصال از خدمت", Sub(F)
+                                                     Enter(F, "Pcode", "9956")
+                                                     Click(F, "m_Return")
+                                                 End Sub, True)
+        Assert.Equal({" 0 0"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
+    End Sub
 End Class
