@@ -1,0 +1,563 @@
+Imports JMPUB
+Imports Xunit
+
+' 015_Salary's payroll jobs from the ribbon's "حقوق و دستمزد" tab, and 004_Personel's from "پرسنلي"; staff codes 9951-9959, payroll month 1405/1.
+Public Class SalaryJobsTests
+    Public Sub New()
+        Ui.Run(Sub() TestDb.LoggedIn())
+    End Sub
+
+    ' Opens the screen of the ribbon button, hands it to Act (closing each message box, or with YesToAll answering its first button; their
+    ' texts come back), then closes frmMain.
+    Friend Shared Function OnScreen(ByVal Tab As String, ByVal Button As String, ByVal Act As Action(Of Form), Optional ByVal YesToAll As Boolean = False) As List(Of String)
+        Dim Texts As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
+                       Texts.AddRange(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       If M.MdiChildren.Length <> 1 Then Throw New Exception(Button & ": " & String.Join(" | ", Texts))
+                       Dim F As Form = M.MdiChildren.Single
+                       Dim Acting As Action = Sub()
+                                                  Application.DoEvents()
+                                                  Act(F)
+                                              End Sub
+                       Texts.AddRange(If(YesToAll, Yes(Acting), Dialogs.Answering(Acting)))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Return Texts
+    End Function
+
+    ' The control by its Name, or by the form's member of that name (screens whose controls carry no Name).
+    Friend Shared Function Box(ByVal F As Control, ByVal Name As String) As Object
+        Dim Found = F.Controls.Find(Name, True)
+        If Found.Length > 0 Then Return Found(0)
+        Return F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase).GetValue(F, Nothing)
+    End Function
+
+    ' Types the text into the box and presses Enter in it, as the user does.
+    Friend Shared Sub Enter(ByVal F As Control, ByVal Name As String, ByVal Text As String)
+        Dim B = Box(F, Name)
+        B.Text = Text
+        Members.Invoke(B, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ' A control the object keeps in a private field of its own or of a base class (the file dialog's name box and button).
+    Friend Shared Function Own(ByVal O As Object, ByVal Name As String) As Object
+        Dim T As Type = O.GetType
+        Do Until T.GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) IsNot Nothing
+            T = T.BaseType
+        Loop
+        Return T.GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(O)
+    End Function
+
+    Friend Shared Sub Click(ByVal F As Control, ByVal Name As String)
+        CType(Box(F, Name), Button).PerformClick()
+    End Sub
+
+    Friend Shared Function Lines(ByVal Sql As String) As String()
+        Return SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray()
+    End Function
+
+    ' Two employees with orders (fix pay 100M and 60M, cost group 1) and the insurance and tax tables of 1405, as their screens store them.
+    Friend Shared Sub TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9951, 9952) Delete From P_SalaryOrderLast Where Pcode In (9951, 9952) " &
+            "Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Fish Where Pcode In (9951, 9952) " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account, Karmand, ShiftCode) Values (9951, N'علي', N'رضايي', 0, 0, 1, 1, 1, 1, N'1001', 0, 0) " &
+            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account, Karmand, ShiftCode) Values (9952, N'مريم', N'احمدي', 0, 0, 1, 1, 1, 0, N'1002', 0, 0) " &
+            "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9951, 0, 1, 80000000, 20000000, 0, 1405, 1) " &
+            "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9952, 0, 1, 60000000, 0, 0, 1405, 1) " &
+            "Delete From P_InsurTable Where Yeeaar = 1405 Insert Into P_InsurTable (Yeeaar, InsurType, EmpIns, BossIns, IdelIns) Values (1405, 0, 7, 20, 3) " &
+            "Delete From P_TaxTable Where Yeeaar = 1405 Insert Into P_TaxTable (Yeeaar, LowLimit, UpLimit, TaxPercent) Values (1405, 0, 50000000, 0) " &
+            "Insert Into P_TaxTable (Yeeaar, LowLimit, UpLimit, TaxPercent) Values (1405, 50000000, NULL, 10)")
+    End Sub
+
+    ' A new employee is saved from the personnel file once the code is a staff detail account; a code that is not one is refused.
+    <Fact>
+    Public Sub PersonnelFileSavesANewEmployee()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9953, 9959) Delete From A_DetailAccIdent Where DetailAccCode = 9953 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9953, N'حسن كريمي', 3)")
+        Dim Texts = OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
+                                                                   Click(F, "m_new")
+                                                                   Enter(F, "Pcode", "9959")
+                                                                   Enter(F, "Pcode", "9953")
+                                                                   Box(F, "Fname").Text = "حسن"
+                                                                   Box(F, "Lname").Text = "كريمي"
+                                                                   Box(F, "Account").Text = "2001"
+                                                                   Click(F, "m_Save")
+                                                               End Sub)
+        Assert.Contains(Texts, Function(T) T.StartsWith("كد پرسنل بايد در حسابهاي تفصيل"))
+        Assert.Equal({"حسن كريمي 2001 0 1 1"}, Lines("Select Fname, Lname, Account, TaxType, InsurBranch, TaxBranch From P_Personel Where Pcode = 9953"))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Personel Where Pcode = 9959")))
+    End Sub
+
+    ' The payroll run gives each employee with an order and work days a payslip whose net pay follows from the order, the insurance and the tax table.
+    <Fact>
+    Public Sub PayrollRunWritesPayslips()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 1, 227.334) Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9952, 1405, 1, 113.667)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save"))
+            Assert.Contains("محاسبات با موفقيت انجام شد ", Texts)
+            Assert.Equal({"9951 100000000 7000000 4300000 88700000", "9952 30000000 2100000 0 27900000"},
+                         Lines("Select Pcode, Round(GrossPay, 0), EmpIns, Tax, NetPay From P_Fish Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 1 Delete From P_Action Where Pcode In (9951, 9952) Update P_CalcMonth Set Yeeaar = 1404, Moonth = 12")
+        End Try
+    End Sub
+
+    ' With work days for someone who has no order in force the run stops and lists him.
+    <Fact>
+    Public Sub PayrollRunStopsOnAnEmployeeWithoutOrder()
+        TwoEmployees()
+        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CalcMonth = 2 Where Pcode = 9952 Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9952, 1405, 1, 100)")
+        Try
+            Dim Listed As String = ""
+            Dim Texts = OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Dialogs.Answering(Of Form)(Sub() Click(F, "m_save"), Sub(D)
+                                                                                                                                 Listed = D.GetType.Name
+                                                                                                                                 D.Close()
+                                                                                                                             End Sub))
+            Assert.Equal("frmOrderTest", Listed)
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Fish Where Yeeaar = 1405 And Moonth = 1")))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
+        End Try
+    End Sub
+
+    ' Work days of the month: the hours typed, Friday hours with them, land in P_Action (work is the month's hours less the absence).
+    <Fact>
+    Public Sub WorkSheetSavesTheMonthsHours()
+        TwoEmployees()
+        Dim Next_ As String = ""
+        Dim Texts = OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
+                                                           Click(F, "m_new")
+                                                           Enter(F, "Pcode", "9951")
+                                                           Box(F, "Over").Text = "10"
+                                                           Box(F, "Friday").Text = "8"
+                                                           Box(F, "Absence").Text = "7.334"
+                                                           Members.Invoke(Box(F, "Absence"), "OnLeave", EventArgs.Empty)
+                                                           Click(F, "m_Save")
+                                                       End Sub)
+        Assert.Empty(Texts)
+        Assert.Equal({"220 10 8 7.334"}, Lines("Select [Work], [Over], Friday, absence From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode = 9951"))
+        SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
+    End Sub
+
+    ' Clicks the tree node and picks "new" from its menu; the unit dialog gets the code and description (first, if asked, none) and OK.
+    Private Shared Sub NewUnit(ByVal F As Form, ByVal Node As TreeNode, ByVal Code As String, ByVal Desc As String, ByVal Texts As List(Of String), Optional ByVal EmptyFirst As Boolean = False)
+        Dim Tree = CType(Box(F, "TreeView1"), TreeView)
+        Members.Invoke(Tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0))
+        Dim Tries = 0
+        Texts.AddRange(Dialogs.Answering(Of Form)(Sub() CType(Box(F, "contextpop_gcat"), Object).Items("contextpop_new").PerformClick(),
+                                                   Sub(D)
+                                                       Box(D, "DepCode").Text = Code
+                                                       If Tries = 0 AndAlso EmptyFirst Then Click(D, "cmdOk")
+                                                       Box(D, "DepDesc").Text = Desc
+                                                       Click(D, "cmdOk")
+                                                       Tries += 1
+                                                   End Sub))
+    End Sub
+
+    ' The organisation tree opens on the company, takes a unit under it and one under that unit (a unit without description is refused).
+    <Fact>
+    Public Sub OrgTreeAddsUnits()
+        SQLLib.ExecuteX("Delete From P_Chart Where DepCode In (9951, 9952)")
+        Dim Texts As New List(Of String)
+        Texts.AddRange(OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F)
+                                                                     Dim Tree = CType(Box(F, "TreeView1"), TreeView)
+                                                                     NewUnit(F, Tree.Nodes(0), "9951", "مالي", Texts, True)
+                                                                     NewUnit(F, Tree.Nodes.Find("R" & TestDb.Scalar("Select DepId From P_Chart Where DepCode = 9951").ToString, True).Single, "9952", "حسابداري", Texts)
+                                                                 End Sub))
+        Assert.Equal({"شرح وارد نشده"}, Texts.ToArray)
+        Assert.Equal({"9951 مالي ", "9952 حسابداري 9951"}, Lines("Select C.DepCode, C.DepDesc, P.DepCode From P_Chart C Left Join P_Chart P On P.DepId = C.PDepId Where C.DepCode In (9951, 9952) Order By C.DepCode"))
+    End Sub
+
+    ' The payslip report, opened first thing, offers the payroll year and previews the month's slips of the code ranges typed.
+    <Fact>
+    Public Sub PayslipReportPreviewsTheMonthsSlips()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, GrossPay, NetPay) Values (1405, 2, 9951, 0, 100000000, 88700000) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, GrossPay, NetPay) Values (1405, 2, 9952, 0, 30000000, 27900000)")
+        Try
+            Dim Year As String = "", Slips As DataTable = Nothing
+            Dim Texts = OnScreen("حقوق و دستمزد", "صدور فيش حقوق", Sub(F)
+                                                                     Year = Box(F, "yeeaar").Text
+                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 1
+                                                                     Box(F, "FCoCode").Text = "0"
+                                                                     Box(F, "FPcode").Text = "9951"
+                                                                     Box(F, "TPcode").Text = "9952"
+                                                                     Click(F, "m_save")
+                                                                     Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text.EndsWith("report40.rpt"))
+                                                                     Slips = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
+                                                                     V.Close()
+                                                                 End Sub)
+            Assert.Empty(Texts)
+            Assert.Equal("1405", Year)
+            Assert.Equal({"9951 رضايي 88700000", "9952 احمدي 27900000"}, Slips.Rows.Cast(Of DataRow).Select(Function(R) R("Pcode") & " " & R("Lname") & " " & R("NetPay")).ToArray())
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 2")
+        End Try
+    End Sub
+
+    ' The bank disk (Melli) writes FL<date>.PAY into the folder the user picks: a header with the count and the total, then account and net pay per slip.
+    <Fact>
+    Public Sub BankDiskWritesThePayFileWhereTheUserChose()
+        TwoEmployees()
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "salaryDisk" & Process.GetCurrentProcess.Id)
+        IO.Directory.CreateDirectory(Dir)
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك ملي') " &
+                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9951, N'1001', 88700000) Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9952, N'1002', 27900000)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "ديسك بانك ملي", Sub(F)
+                                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 2
+                                                                    CType(Box(F, "BranchCode"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951"))
+                                                                    CType(Members.Field(F, "_FolderBrowserDialogTextDBF"), FolderBrowserDialog).SelectedPath = Dir
+                                                                    Dialogs.Answering(Of Form)(Sub() Click(F, "m_saveText"), Sub(D) D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick())
+                                                                End Sub)
+            Dim File = IO.Path.Combine(Dir, "FL" & Pub1.curDate.Substring(2).Replace("/", "") & ".PAY")
+            Assert.True(IO.File.Exists(File), String.Join("|", Texts))
+            Assert.Equal({"0000000002000000116600000", "0000001001000000088700000", "0000001002000000027900000"}, IO.File.ReadAllLines(File))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 3")
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
+
+    ' A person without order, and the order type, job, unit and cost centre an order names (entered on their own screens).
+    Private Shared Sub OrderBases(ByVal Pcode As Integer)
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = " & Pcode & " Delete From P_SalaryOrderLast Where Pcode = " & Pcode & " Delete From P_PreSalaryOrder Where Pcode = " & Pcode &
+            " Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (" & Pcode & ", N'رضا', N'نوري', 0, 0, 1) " &
+            "Delete From P_Base Where BaseType In (2, 4) And BaseCode = 9954 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9954, N'استخدام') " &
+            "Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (4, 9954, N'حسابدار') Delete From P_Chart Where DepCode = 9954 Insert Into P_Chart (DepCode, DepDesc) Values (9954, N'مالي') " &
+            "Delete From A_DetailClass Where ClassCode = 9954 Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9954, N'مراكز هزينه', 7) " &
+            "Delete From A_DetailAccIdent Where DetailAccCode = 9954 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9954, N'اداري', 9954)")
+    End Sub
+
+    ' Types an order for the person into the order screen and saves it.
+    Private Shared Sub TypeOrder(ByVal F As Form, ByVal Pcode As String)
+        Click(F, "m_new")
+        Enter(F, "Pcode", Pcode)
+        CType(Box(F, "idOrderType"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9954"))
+        CType(Box(F, "AstGroupCode"), ComboBox).SelectedIndex = 0
+        CType(Box(F, "salaryType"), ComboBox).SelectedIndex = 0
+        Enter(F, "JobCode", "9954")
+        Enter(F, "Depcode", "9954")
+        Enter(F, "CostCode", "9954")
+        Box(F, "OrderDate").Text = "1405/01/05"
+        Box(F, "ActDate").Text = "1405/01/01"
+        Box(F, "CalcDate").Text = "1405/01"
+        Box(F, "Sal1").Text = "70000000"
+        Box(F, "Sal2").Text = "15000000"
+        Members.Invoke(Box(F, "Sal2"), "OnLeave", EventArgs.Empty)
+        Click(F, "m_Save")
+    End Sub
+
+    ' A final order for a new employee: job, unit, cost centre, pay items and calculation month typed in; a code that is no employee is refused.
+    <Fact>
+    Public Sub FinalOrderIsSavedForTheEmployee()
+        OrderBases(9954)
+        Dim Texts = OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
+                                                          Enter(F, "Pcode", "9958")
+                                                          TypeOrder(F, "9954")
+                                                      End Sub)
+        Assert.Equal({"كد پرسنلي معتبر وارد كنيد"}, Texts.ToArray)
+        Assert.Equal({"9954 70000000 15000000 0 1405 1 1405/01/01"}, Lines("Select O.CostCode, O.Sal1, O.Sal2, O.SalaryType, O.CalcYear, O.CalcMonth, O.ActDatestr From P_SalaryOrderLast O " &
+                     "Join P_Base J On J.idBase = O.idJobCode And J.BaseCode = 9954 Join P_Chart C On C.DepId = O.DepId And C.DepCode = 9954 Where O.Pcode = 9954"))
+    End Sub
+
+    ' Answers each message box of the action with its first button (Yes, OK), returning their texts.
+    Private Shared Function Yes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
+                                    Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                    B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    ' A draft order typed on the draft screen waits in P_PreSalaryOrder; approved (ticked, confirmed) it becomes the person's final order.
+    <Fact>
+    Public Sub DraftOrderIsApprovedIntoAFinalOrder()
+        OrderBases(9955)
+        OnScreen("حقوق و دستمزد", "حكم پيش نويس", Sub(F) TypeOrder(F, "9955"))
+        Assert.Equal({"70000000 1405 1"}, Lines("Select Sal1, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode = 9955"))
+        Dim Texts = OnScreen("پرسنلي", "تاييد احكام پيش نويس", Sub(F)
+                                                      Box(F, "Pcode1").Text = "9955"
+                                                      Box(F, "Pcode2").Text = "9955"
+                                                      Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                      Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                      Assert.Equal(2, G.Rows)
+                                                      G.SetCellCheck(1, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                                      Click(F, "CmdOk")
+                                                  End Sub, True)
+        Assert.Equal({"آيا احكام پيش نويسي را كه انتخاب كرده ايد, تاييد شوند؟", " براي 1 نفر تائيد احكام انجام شد"}, Texts.ToArray)
+        Assert.Equal({"70000000 15000000 1405 1"}, Lines("Select Sal1, Sal2, CalcYear, CalcMonth From P_SalaryOrderLast Where Pcode = 9955"))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9955")))
+    End Sub
+
+    ' The attendance file: its field widths (Config "فرمت فایلTEXT") and expressions (Config "عبارات ورود كاركرد از فايل") set as the user types them,
+    ' then a file with two employees' lines is read and moved into their work days of the month typed.
+    <Fact>
+    Public Sub AttendanceFileIsReadIntoTheWorkDays()
+        TwoEmployees()
+        Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "action" & Process.GetCurrentProcess.Id & ".txt")
+        IO.File.WriteAllLines(File, {"09951227010000", "09952227000016"})
+        Try
+            OnScreen("پيكربندي", "فرمت فایلTEXT", Sub(F)
+                                                     For Each B In {"IsYMinText", "HourORMinute", "Header", "RecordLen", "f5L", "f6L", "f7L", "f8L", "f9L", "f10L", "f11L", "f12L", "f13L", "f14L", "f15L", "f16L", "f17L", "f18L", "f19L", "f20L"}
+                                                         Box(F, B).Text = "0"
+                                                     Next
+                                                     Box(F, "HourORMinute").Text = "1"
+                                                     Box(F, "f1L").Text = "5" : Box(F, "f2L").Text = "3" : Box(F, "f3L").Text = "3" : Box(F, "f4L").Text = "3"
+                                                     Click(F, "cmdUpdate")
+                                                 End Sub)
+            OnScreen("پيكربندي", "عبارات ورود كاركرد از فايل", Sub(F)
+                                                                  For Each B In {"Yeeaar", "Moonth", "Night", "DefWork", "VacWiths", "VacNons", "Friday", "Disease", "Trafic", "Lunch", "DefLunch", "Mision", "PrePay", "Shift", "Seek", "IsCalc", "OverHoliday", "ShiftTime"}
+                                                                      Box(F, B).Text = "0"
+                                                                  Next
+                                                                  Box(F, "Pcode").Text = "c1" : Box(F, "Work").Text = "c2" : Box(F, "Over").Text = "c3" : Box(F, "Absence").Text = "c4"
+                                                                  Click(F, "cmdUpdate")
+                                                              End Sub)
+            Dim Info As String = ""
+            OnScreen("پرسنلي", "خواندن اطلاعات كاركرد از پرونده -جديد", Sub(F)
+                                                                           Box(F, "yeeaar").Text = "1405"
+                                                                           Box(F, "Moonth").Text = "1"
+                                                                           Dim Dlg = Box(F, "ExpDlg")
+                                                                           Dialogs.Answering(Of Form)(Sub() Click(F, "CmdRet"), Sub(D)
+                                                                                                                                  CType(Own(Dlg, "fileNameComboBox"), Control).Text = File
+                                                                                                                                  CType(Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                                                                              End Sub)
+                                                                           Click(F, "m_Save")
+                                                                           Info = Box(F, "InfLabel").Text
+                                                                       End Sub, True)
+            Assert.Equal("اطلاعات كاركرد براي  2  نفر منتقل شد", Info)
+            Assert.Equal({"9951 227.33 10 0", "9952 211.33 0 16"}, Lines("Select Pcode, Round([Work], 2), [Over], absence From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            IO.File.Delete(File)
+            SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
+        End Try
+    End Sub
+
+    ' Accounts the payroll vouchers post to: expense 81101 for the bonus, severance and leave debits (014's salary voucher accounts), pay 31101, tax 31201.
+    Private Shared Sub VoucherAccounts()
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31201, N'بيمه و ماليات پرداختني', 312 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31201) " &
+                        "Update p_DSalaryAcc1 Set Ast = 81101 Where FName In (N'Gift3', N'CostAmount', N'RVacPrice') Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax' Update p_DSalaryAcc2 Set Ast = 31101 Where FName = N'NetPay'")
+    End Sub
+
+    ' The lines of the voucher the rows of Table for the month point to, with the employees' own lines and the debit and credit totals.
+    Private Shared Function Voucher(ByVal Table As String, ByVal Month As Integer) As String()
+        Dim No = TestDb.Scalar("Select Max(DocNo) From " & Table & " Where Yeeaar = 1405 And Moonth = " & Month)
+        Assert.False(IsDBNull(No), Table & " has no voucher")
+        Return Lines("Select AstAccCode, DetailAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " And DetailAccCode In (9951, 9952) Order By DetailAccCode").
+            Concat(Lines("Select Sum(DebtPrice) - Sum(CredPrice), Max(D.DocOpCode) From A_AccDocItems I Join A_AccDocuments D On D.FinancYear = I.FinancYear And D.TempDocNo = I.TempDocNo Where I.FinancYear = N'1405' And I.TempDocNo = " & No)).ToArray
+    End Function
+
+    ' Leave balance: the hours typed on the work and leave correction screen are priced on the payout screen at the order's hourly wage,
+    ' the ticked row is stored, and its voucher (606) posts it from the leave account to the employee.
+    <Fact>
+    Public Sub LeaveBalancePayoutAndItsVoucher()
+        TwoEmployees()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_BuyRVac Where Yeeaar = 1405 And Moonth = 4")
+        OnScreen("حقوق و دستمزد", "اصلاح كاركرد و مرخصي", Sub(F)
+                                                               Enter(F, "Pcode", "9951")
+                                                               Box(F, "txtrvac").Text = "16"
+                                                               Click(F, "cmdsave")
+                                                           End Sub)
+        OnScreen("حقوق و دستمزد", "فرم اصلاح مانده مرخصی", Sub(F)
+                                                               CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 3
+                                                               Click(F, "cmdRetrieve")
+                                                               Dim G = CType(Box(F, "vsfQ_RVac"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                               Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 2) = "9951")
+                                                               G.set_Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpChecked, R, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                                               Click(F, "cmdSave")
+                                                           End Sub)
+        Assert.Equal({"16 100000000 7272727"}, Lines("Select RVacAmount, FixSalary, RVacPrice From P_BuyRVac Where Yeeaar = 1405 And Moonth = 4 And Pcode = 9951"))
+        Dim Texts = OnScreen("حقوق و دستمزد", "سند ذخيره مرخصي", Sub(F)
+                                                                 F.Controls.Find("Yeeaar", True).Single.Text = "1405"
+                                                                 CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 3
+                                                                 Click(F, "m_save")
+                                                             End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9951 0 7272727", "0 606"}, Voucher("P_BuyRVac", 4))
+    End Sub
+
+    ' Severance: the service hours typed on the tax correction screen give a year of service, the group calculation pays a month's fixed pay
+    ' for it, and the severance voucher (605) posts it to the employee.
+    <Fact>
+    Public Sub SeveranceIsCalculatedAndItsVoucherWritten()
+        TwoEmployees()
+        VoucherAccounts()
+        OnScreen("حقوق و دستمزد", "اصلاح اطلاعات مالياتي", Sub(F)
+                                                                Enter(F, "Pcode", "9952")
+                                                                Box(F, "txtTotalWork").Text = "2676.91"
+                                                                Click(F, "cmdsave")
+                                                            End Sub)
+        Dim Texts = OnScreen("حقوق و دستمزد", "محاسبه بازخريد سنوات گروهي", Sub(F)
+                                                                            Box(F, "Yeeaar").Text = "1405"
+                                                                            CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 4
+                                                                            Click(F, "m_save")
+                                                                        End Sub, True)
+        Assert.Contains("پايان محاسبات", Texts)
+        Assert.Equal({"9951 0", "9952 60000000"}, Lines("Select Pcode, CostAmount From P_BuyCost Where Yeeaar = 1405 And Moonth = 5 And Pcode In (9951, 9952) Order By Pcode"))
+        Texts = OnScreen("حقوق و دستمزد", "صدور سند بازخريد", Sub(F)
+                                                              Box(F, "Yeeaar").Text = "1405"
+                                                              CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 4
+                                                              Click(F, "m_Save")
+                                                          End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9952 0 60000000", "0 605"}, Voucher("P_BuyCost", 5))
+    End Sub
+
+    ' Bonus: the year's bonus on the whole fixed pay for a full year of service, taxed above the tax-free amount; its voucher (604) posts
+    ' the bonus to the account typed, the pay to each employee and the tax to the tax account.
+    <Fact>
+    Public Sub BonusIsCalculatedAndItsVoucherWritten()
+        TwoEmployees()
+        VoucherAccounts()
+        Dim Texts = OnScreen("حقوق و دستمزد", "محاسبه عيدي", Sub(F)
+                                                             Box(F, "yeeaar").Text = "1405"
+                                                             CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                             CType(Box(F, "OptAll"), RadioButton).Checked = True
+                                                             CType(Box(F, "OptCalcTypeEmp"), RadioButton).Checked = True
+                                                             Box(F, "MaxGift").Text = "0"
+                                                             Box(F, "MaxTax").Text = "100000000"
+                                                             Click(F, "m_save")
+                                                         End Sub, True)
+        Assert.Contains(" محاسبات عيدي با موفقيت انجام شد", Texts)
+        Assert.Equal({"9951 200000000 10000000 190000000", "9952 120000000 2000000 118000000"}, Lines("Select Pcode, Gift3, Tax, GiftPay From P_PGift Where Yeeaar = 1405 And Pcode In (9951, 9952) Order By Pcode"))
+        Texts = OnScreen("حقوق و دستمزد", "سند عيدي", Sub(F)
+                                                      F.Controls.Find("Yeeaar", True).Single.Text = "1405"
+                                                      CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                      Box(F, "AstDebt").Text = "81101"
+                                                      Box(F, "AstCred").Text = "31101"
+                                                      Box(F, "DetailCred").Text = "0"
+                                                      Click(F, "m_save")
+                                                  End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
+    End Sub
+
+    ' Types a grid cell as a user does: selects it, starts its editor, writes, ends the edit.
+    Friend Shared Sub TypeCell(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    ' Advances of a month: calculated as a percentage of the order's fixed pay for the staff who take them (a second run is refused),
+    ' one edited on the correction screen, then all taken back.
+    <Fact>
+    Public Sub AdvanceIsCalculatedEditedAndTakenBack()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Advance Where Yeeaar = 1405 And Moonth = 7")
+        Dim Calc = Sub(F As Form)
+                       Box(F, "yeeaar").Text = "1405"
+                       CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                       Box(F, "Text1").Text = "30"
+                       Click(F, "m_save")
+                   End Sub
+        Assert.Equal("محاسبه با موفقيت انجام شد", OnScreen("حقوق و دستمزد", "محاسبه مساعده كاركنان", Calc).Last)
+        Assert.Equal({"9951 30000000"}, Lines("Select Pcode, Advance From P_Advance Where Yeeaar = 1405 And Moonth = 7 And Pcode In (9951, 9952)"))
+        Assert.Equal("  مساعده  ماه 1405/7  محاسبه شده است ", OnScreen("حقوق و دستمزد", "محاسبه مساعده كاركنان", Calc).Last)
+        OnScreen("حقوق و دستمزد", "فرم اصلاح مساعده", Sub(F)
+                                                          Box(F, "Yeeaar").Text = "1405"
+                                                          CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                                                          Click(F, "cmdRetreive")
+                                                          Dim G = CType(Box(F, "fgAdvance"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                          TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9951"), 4, "25000000")
+                                                          Click(F, "CmdSave")
+                                                      End Sub)
+        Assert.Equal({"9951 25000000"}, Lines("Select Pcode, Advance From P_Advance Where Yeeaar = 1405 And Moonth = 7 And Pcode In (9951, 9952)"))
+        OnScreen("حقوق و دستمزد", "برگشت مساعده", Sub(F)
+                                                    Box(F, "yeeaar").Text = "1405"
+                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                                                    Click(F, "m_save")
+                                                End Sub, True)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_Advance Where Yeeaar = 1405 And Moonth = 7")))
+    End Sub
+
+    ' A base list (banks): two rows added and typed, saved into P_Base under the list's kind; one of them deleted again.
+    <Fact>
+    Public Sub BaseListAddsAndDeletesRows()
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode In (9961, 9962)")
+        OnScreen("حقوق و دستمزد", "بانكها", Sub(F)
+                                              Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                              For Each Bank In {"9961 بانك ملت", "9962 بانك تجارت"}
+                                                  Click(F, "_Command1_3")
+                                                  TypeCell(G, G.Rows - 1, 0, Bank.Split(" "c)(0))
+                                                  TypeCell(G, G.Rows - 1, 1, Bank.Substring(5))
+                                              Next
+                                              Click(F, "_Command1_1")
+                                              G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 0) = "9962")
+                                              Click(F, "_Command1_4")
+                                              Click(F, "_Command1_1")
+                                          End Sub)
+        Assert.Equal({"9961 بانك ملت"}, Lines("Select BaseCode, BaseDesc From P_Base Where BaseType = 9 And BaseCode In (9961, 9962)"))
+    End Sub
+
+    ' The base rate table: a group added with its daily wage and base pay, then its daily wage edited.
+    <Fact>
+    Public Sub BaseRateTableAddsAndEditsAGroup()
+        SQLLib.ExecuteX("Delete From P_BaseRate Where [Group] = 99")
+        Dim G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing
+        OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
+                                                       G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                       Click(F, "_Command1_3")
+                                                       TypeCell(G, G.Rows - 1, 3, "99")
+                                                       TypeCell(G, G.Rows - 1, 2, "1000000")
+                                                       TypeCell(G, G.Rows - 1, 1, "30000000")
+                                                       TypeCell(G, G.Rows - 1, 0, "0")
+                                                       Click(F, "_Command1_1")
+                                                   End Sub)
+        Assert.Equal({"1000000 30000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 99"))
+        OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
+                                                       G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                       TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 3) = "99"), 2, "1200000")
+                                                       Click(F, "_Command1_1")
+                                                   End Sub)
+        Assert.Equal({"1200000 30000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 99"))
+    End Sub
+
+    ' Separation: an employee is separated with a cause, date and month (a year left at 0 is refused first), then the separation is undone.
+    <Fact>
+    Public Sub SeparationIsRecordedAndUndone()
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9956 Insert Into P_Personel (Pcode, Fname, Lname, IdNo, EmpType) Values (9956, N'سارا', N'مرادي', N'', 1) " &
+                        "Delete From P_Base Where BaseType = 3 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (3, 9956, N'استعفا')")
+        Dim Cause = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 3 And BaseCode = 9956"))
+        Dim Texts = OnScreen("حقوق و دستمزد", "انفصال از خدمت", Sub(F)
+                                                                 Enter(F, "Pcode", "9956")
+                                                                 Box(F, "LeaveDate").Text = "1405/06/31"
+                                                                 CType(Box(F, "LeaveCause"), ComboBox).SelectedValue = Cause
+                                                                 CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 5
+                                                                 Click(F, "m_Cut")
+                                                                 Box(F, "txtYear").Text = "1405"
+                                                                 Click(F, "m_Cut")
+                                                             End Sub, True)
+        Assert.Equal({"سال صحيح را مشخص كنيد", "ايا اين پرسنل از خدمت منفصل شده است"}, Texts.ToArray)
+        Assert.Equal({Cause & " 1405 6"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
+        Assert.Equal(CInt(TestDb.Scalar("Select dbo.DtoN(N'1405/06/31')")), CInt(TestDb.Scalar("Select LeaveDate From P_Personel Where Pcode = 9956")))
+        OnScreen("حقوق و دستمزد", "انفصال از خدمت", Sub(F)
+                                                     Enter(F, "Pcode", "9956")
+                                                     Click(F, "m_Return")
+                                                 End Sub, True)
+        Assert.Equal({" 0 0"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
+    End Sub
+End Class
