@@ -160,3 +160,71 @@ BEGIN
     GROUP BY h.FinancYear, h.InvCode, d.GoodCode, ISNULL(d.BatchNo, 0), ISNULL(d.BatchYear, h.FinancYear)
 END
 GO
+GO
+-- Voucher lines of the types that take a price estimate (frmEstRep: filtered by RDDate, RDType, RDNo, InvCode, TypeNo, Fee; Estimated once an estimate voucher is linked).
+CREATE VIEW INA_vwEstimatableRec
+AS
+SELECT T.RecDlvTypeDsc, I.InvName, H.RDNo, H.StrDate, CAST(CASE WHEN H.idEstDoc IS NULL THEN 0 ELSE 1 END AS bit) AS Estimated,
+       G.GoodName, D.Amount, H.InvCode, D.Fee, H.RDType, H.TypeNo, H.RDDate, D.GoodCode, H.FinancYear
+FROM GoodRecDlvH H
+JOIN GoodRecDlv D ON D.idRD = H.idRD
+JOIN GoodRDType T ON T.RDType = H.RDType AND T.RecDlvType = H.TypeNo AND T.estimate = 1
+LEFT JOIN Inventory I ON I.InvCode = H.InvCode
+LEFT JOIN Good G ON G.GoodCode = D.GoodCode
+GO
+-- Sales circulars in force on @Date for each branch of their branch class (none: every branch): the credit terms (days*count),
+-- the rial awards and the count awards of each good, one row per circular; a request's terms pair them by the circular's Aref.
+CREATE FUNCTION dbo.GetLastGCredit (@Date int)
+RETURNS TABLE
+AS
+RETURN (SELECT H.AId, H.Aref, I.InvCode, D.GoodCode, D.gaward, D.gcount FROM GoodCreditH H JOIN GoodCredit D ON D.AId = H.AId
+        JOIN Inventory I ON H.InvClass IS NULL OR I.InvClass = H.InvClass WHERE @Date BETWEEN H.FromDate AND H.ToDate)
+GO
+CREATE FUNCTION dbo.GetLastGAwardR (@Date int)
+RETURNS TABLE
+AS
+RETURN (SELECT H.AId, H.Aref, I.InvCode, D.GoodCode, D.gaward, D.gcount FROM GoodAwardRH H JOIN GoodAwardR D ON D.AId = H.AId
+        JOIN Inventory I ON H.InvClass IS NULL OR I.InvClass = H.InvClass WHERE @Date BETWEEN H.FromDate AND H.ToDate)
+GO
+CREATE FUNCTION dbo.GetLastGAward (@Date int)
+RETURNS TABLE
+AS
+RETURN (SELECT H.AId, H.Aref, I.InvCode, D.GoodCode, D.gaward, D.gcount FROM GoodAwardH H JOIN GoodAward D ON D.AId = H.AId
+        JOIN Inventory I ON H.InvClass IS NULL OR I.InvClass = H.InvClass WHERE @Date BETWEEN H.FromDate AND H.ToDate)
+GO
+-- The credit terms a sales request (frmGRDBchildGrid) offers for each good of branch @InvCode on @Date: ItemDesc1 the credit
+-- (days*count), ItemDesc2 the rial award and ItemDesc5 the count award of the same circular (Aref), latest circular first.
+CREATE PROCEDURE dbo.Darkhastdata @Date int, @InvCode int
+AS
+SELECT GC.GoodCode, CAST(GC.gaward AS varchar(8)) + '*' + CAST(GC.gcount AS varchar(5)) AS ItemDesc1,
+       CAST(GA.gaward AS varchar(8)) + '*' + CAST(GA.gcount AS varchar(5)) AS ItemDesc2,
+       CAST(GAN.gaward AS varchar(8)) + '*' + CAST(GAN.gcount AS varchar(5)) AS ItemDesc5, GC.GoodCode AS BGoodCode
+FROM GetLastGCredit(@Date) GC
+LEFT OUTER JOIN GetLastGAwardR(@Date) GA ON GC.Aref = GA.Aref AND GC.GoodCode = GA.GoodCode AND GA.InvCode = GC.InvCode
+LEFT OUTER JOIN GetLastGAward(@Date) GAN ON GC.Aref = GAN.Aref AND GC.GoodCode = GAN.GoodCode AND GAN.InvCode = GC.InvCode
+WHERE GC.InvCode = @InvCode
+ORDER BY GC.AId DESC
+GO
+-- Header of a base document (frmGRDBchildGrid: TypeNo 1805): @Cols/@Vals are the caller's column and value lists; number @RDBaseNo,
+-- or (0) the next number of the type and year. The caller reads the row back through @@IDENTITY.
+CREATE PROCEDURE dbo.G_spInsertHeader @TypeNo smallint, @FinancYear nvarchar(4), @Cols nvarchar(4000), @Vals nvarchar(4000), @RDBaseNo int
+AS
+BEGIN
+    IF ISNULL(@RDBaseNo, 0) = 0
+        SELECT @RDBaseNo = ISNULL(MAX(RDBaseNo), 0) + 1 FROM GRDBHeader WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear
+    DECLARE @sql nvarchar(4000)
+    SET @sql = N'INSERT INTO GRDBHeader (' + @Cols + N', RDBaseNo) VALUES (' + @Vals + N', ' + CAST(@RDBaseNo AS nvarchar(20)) + N')'
+    EXEC (@sql)
+END
+GO
+-- Before a base document is deleted (frmGRDBchildGrid): refused once an invoice was issued on it.
+CREATE PROCEDURE dbo.G_spDeleteUseProg @FinancYear nvarchar(4), @RDBaseNo int, @TypeNo smallint
+AS
+BEGIN
+    IF EXISTS (SELECT 1 FROM Fact_ref R JOIN GRDBHeader H ON H.idGRDB = R.idGRDB WHERE H.TypeNo = @TypeNo AND H.FinancYear = @FinancYear AND H.RDBaseNo = @RDBaseNo)
+    BEGIN
+        RAISERROR(N'براي اين درخواست فاکتور صادر شده است', 16, 1)
+        RETURN -2
+    END
+END
+GO

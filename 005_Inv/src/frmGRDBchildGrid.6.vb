@@ -42,4 +42,47 @@ Partial Friend Class frmGRDBchildGrid
         GridView1.OptionsBehavior.Editable = (n <> 4)
         GridView2.OptionsBehavior.Editable = (n <> 4)
     End Sub
+    ' The find box filters both goods grids (their find columns are set in the designer); the grids' key handlers type into it.
+    Private Sub txtFind_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtFind.TextChanged
+        GridView1.ApplyFindFilter(txtFind.Text)
+        GridView2.ApplyFindFilter(txtFind.Text)
+    End Sub
+
+    Private Sub txtFind_Click(ByVal sender As Object, ByVal e As EventArgs) Handles txtFind.Click
+        txtFind.SelectAll()
+    End Sub
+
+    ' Enter or Down goes from the find box to the goods grid to type the amounts.
+    Private Sub txtFind_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtFind.KeyDown
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Down Then GoodGrid.Focus()
+    End Sub
+
+    Private Sub btnfildel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnfildel.Click
+        txtFind.Text = String.Empty
+    End Sub
+
+    ' Delete (a key without a character, so KeyPress never sees it) clears the search text, as Back does.
+    Private Sub GridView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles GridView1.KeyDown
+        If e.KeyCode = Keys.Delete Then
+            e.Handled = True
+            txtFind.Text = ""
+        End If
+    End Sub
+
+    ' An award row takes a whole amount, and an amount needs its credit term (as the save checks).
+    Private Sub GridView2_ValidateRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.ValidateRowEventArgs) Handles GridView2.ValidateRow
+        If e.Row Is Nothing Then Exit Sub
+        If Not Tools.IsInt(e.Row("Amount")) And Trim(e.Row("Amount")) <> "" Then
+            e.Valid = False
+            GridView2.SetColumnError(GridView2.Columns("Amount"), "مقدار صحیح وارد شود  ")
+            lblerr.Text = "مقدار صحیح وارد شود "
+        ElseIf Tools.NullCheck(e.Row("ItemDesc1"), "0*0") = "0*0" AndAlso Val(e.Row("Amount")) > 0 Then
+            e.Valid = False
+            GridView2.SetColumnError(GridView2.Columns("ItemDesc1"), "مدت اعتبار تعیین گردد  ")
+            lblerr.Text = "مدت اعتبار تعیین گردد "
+        Else
+            GridView2.ClearColumnErrors()
+            lblerr.Text = ""
+        End If
+    End Sub
 End Class

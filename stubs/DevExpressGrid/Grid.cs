@@ -180,11 +180,20 @@ namespace DevExpress.XtraGrid
     }
     public class GridLevelNodeCollection : List<GridLevelNode> { public void AddRange(GridLevelNode[] n) => base.AddRange(n); public GridLevelNode Add(string relation, BaseView view) { var n = new GridLevelNode { RelationName = relation, LevelTemplate = view }; Add(n); return n; } }
 
-    public class GridSplitContainer : SplitContainer, ISupportInitialize
+    // The grid sits in Panel1; Panel2 (a split view of the same grid) stays hidden.
+    public class GridSplitContainer : Panel, ISupportInitialize
     {
         GridControl grid;
-        public GridControl Grid { get => grid; set { grid = value; if (value != null) { value.Dock = DockStyle.Fill; Panel1.Controls.Add(value); Panel2Collapsed = true; } } }
+        public GridSplitContainer() { Controls.Add(Panel1); }
+        public SplitGroupPanel Panel1 { get; } = new SplitGroupPanel { Dock = DockStyle.Fill };
+        public SplitGroupPanel Panel2 { get; } = new SplitGroupPanel();
+        public GridControl Grid { get => grid; set { grid = value; if (value != null) { value.Dock = DockStyle.Fill; Panel1.Controls.Add(value); } } }
         public void Initialize() { }
+        public void BeginInit() { } public void EndInit() { }
+        public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
+    }
+    public class SplitGroupPanel : Panel, ISupportInitialize
+    {
         public void BeginInit() { } public void EndInit() { }
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
     }
@@ -264,11 +273,4 @@ namespace DevExpress.XtraGrid
     {
         public GridGroupSummaryItem Add(SummaryItemType type, string field, GridColumn col, string format) { var i = new GridGroupSummaryItem(type, field, col, format); Add(i); return i; }
     }
-}
-
-// The caption appearance the designers set on a GridSplitContainer's panels (held, not drawn).
-public static class GridSplitPanelAppearance
-{
-    static readonly System.Runtime.CompilerServices.ConditionalWeakTable<System.Windows.Forms.SplitterPanel, DevExpress.Utils.AppearanceObject> held = new System.Runtime.CompilerServices.ConditionalWeakTable<System.Windows.Forms.SplitterPanel, DevExpress.Utils.AppearanceObject>();
-    public static DevExpress.Utils.AppearanceObject AppearanceCaption(this System.Windows.Forms.SplitterPanel p) => held.GetValue(p, _ => new DevExpress.Utils.AppearanceObject());
 }

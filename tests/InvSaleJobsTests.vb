@@ -1,0 +1,79 @@
+Imports JMPUB
+Imports Xunit
+
+' 005_Inv (ribbon "انبار") and 006_Sale (ribbon "فروش") screens as their users take them; codes 917x are this file's own.
+Public Class InvSaleJobsTests
+    ' A control or grid view the screen keeps in a WithEvents field (Inv's screens are Friend, reached late-bound).
+    Private Shared Function C(ByVal F As Object, ByVal Name As String) As Object
+        Return Members.Field(F, "_" & Name)
+    End Function
+
+    Private Shared Function Rows(ByVal Sql As String) As String()
+        Dim T As DataTable = Nothing
+        Ui.Run(Sub() T = SQLLib.SelectX(Sql))
+        Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
+    End Function
+
+    ' A sales request (frmGRDBchildGrid): the find box narrows the goods, the credit term of the circular in force is offered
+    ' per good, a bad award amount and a missing term are refused, and the save writes the header and the lines.
+    <Fact>
+    Public Sub SalesRequestIsSavedWithTheCreditTermsOfTheCircularInForce()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 1805 And RDBaseNo In (Select RDBaseNo From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171)" &
+                                   " Delete From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171" &
+                                   " Delete From GoodCredit Where AId In (Select AId From GoodCreditH Where Aref = N'I17')  Delete From GoodCreditH Where Aref = N'I17'" &
+                                   " Delete From GoodAward Where AId = 9171  Delete From GoodAwardH Where AId = 9171" &
+                                   " Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (10101, 99991229, N'I17')" &
+                                   " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1001', 30, 1 From GoodCreditH Where Aref = N'I17'" &
+                                   " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 60, 1 From GoodCreditH Where Aref = N'I17'" &
+                                   " Insert Into GoodAwardH (AId, FromDate, ToDate, Aref) Values (9171, 10101, 99991229, N'I17')" &
+                                   " Insert Into GoodAward (AId, GoodCode, gcount, gaward) Values (9171, N'1002', 0, 100)")
+               End Sub)
+        MainTests.FromRibbon("انبار", "ثبت درخواست کالا",
+                             Sub(F)
+                                 Try
+                                     Dim Find = C(F, "txtFind"), GV1 = C(F, "GridView1"), GV2 = C(F, "GridView2")
+                                     Dim All As Integer = GV1.RowCount
+                                     Find.Text = "1002"
+                                     Assert.Equal({"1002"}, Enumerable.Range(0, GV1.RowCount).Select(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode"))).ToArray)
+                                     Members.Invoke(Find, "OnClick", EventArgs.Empty)
+                                     Assert.Equal(4, Find.SelectionLength)
+                                     Members.Invoke(GV1, "RaiseKeyDown", New KeyEventArgs(Keys.Delete))
+                                     Assert.Equal(All, GV1.RowCount)
+                                     Find.Text = "1001"
+                                     C(F, "btnfildel").PerformClick()
+                                     Assert.Equal("", Find.Text)
+                                     Members.Invoke(Find, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                     ' the terms offered for the goods of branch 1: each good's own circular
+                                     Dim Terms As DataTable = C(F, "RepositoryItemGridLookUpEdit1").DataSource
+                                     Assert.Equal({"1001 30*1", "1002 60*1"}, Terms.Rows.Cast(Of DataRow).Select(Function(R) R("GoodCode") & " " & R("ItemDesc1")).OrderBy(Function(S) S).ToArray)
+                                     Assert.Equal({"1002"}, Enumerable.Range(0, GV2.RowCount).Select(Function(I) CStr(GV2.GetRowCellValue(I, "GoodCode"))).ToArray)
+                                     C(F, "DetailCode1").Text = "9171" : C(F, "DetailCode2").Text = "9172"
+                                     Dim R1 = Enumerable.Range(0, GV1.RowCount).First(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = "1001")
+                                     Dim R2 = Enumerable.Range(0, GV1.RowCount).First(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = "1002")
+                                     GV1.SetRowCellValue(R1, "Amount", "3") : GV1.SetRowCellValue(R1, "ItemDesc1", "30*1")
+                                     GV1.SetRowCellValue(R2, "Amount", "2") : GV1.SetRowCellValue(R2, "ItemDesc1", "60*1")
+                                     ' an award amount that is no whole number is refused
+                                     GV2.FocusedRowHandle = 0
+                                     GV2.SetRowCellValue(0, "Amount", "1.5")
+                                     Dialogs.Answering(Sub() GV2.UpdateCurrentRow())
+                                     Assert.Equal("مقدار صحیح وارد شود", C(F, "lblerr").Text.Trim)
+                                     Assert.True(GV2.HasColumnErrors)
+                                     GV2.SetRowCellValue(0, "Amount", "1")
+                                     Dialogs.Answering(Sub() GV2.UpdateCurrentRow())
+                                     Assert.Equal("مدت اعتبار تعیین گردد", C(F, "lblerr").Text.Trim)
+                                     GV2.SetRowCellValue(0, "ItemDesc1", "60*1")
+                                     Dialogs.Answering(Sub() GV2.UpdateCurrentRow())
+                                     Assert.False(GV2.HasColumnErrors)
+                                     Assert.Empty(Dialogs.Answering(Sub() C(F, "TlbSaveAs").PerformClick()))
+                                     Assert.NotEqual("", C(F, "RDNo").Text)
+                                 Finally
+                                     Dialogs.Answering(Sub() F.Close())
+                                 End Try
+                             End Sub)
+        Assert.Equal({"9172 1 1"}, Rows("Select DetailCode2, InvCode, TGCode From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171"))
+        Assert.Equal({"1001 3 30*1", "1002 2 60*1", "1002 1 60*1"},
+                     Rows("Select B.GoodCode, B.Amount, B.ItemDesc1 From GoodRDBase B Join GRDBHeader H On H.TypeNo = B.TypeNo And H.FinancYear = B.FinancYear And H.RDBaseNo = B.RDBaseNo Where H.TypeNo = 1805 And H.DetailCode1 = 9171 Order By B.Id"))
+    End Sub
+End Class
