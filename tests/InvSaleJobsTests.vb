@@ -68,11 +68,14 @@ Public Class InvSaleJobsTests
                                      Assert.False(GV2.HasColumnErrors)
                                      Assert.Empty(Dialogs.Answering(Sub() C(F, "TlbSaveAs").PerformClick()))
                                      Assert.NotEqual("", C(F, "RDNo").Text)
+                                     ' sending it by SMS stops at the GSM modem: its licence refuses the placeholder key (no serial port: the port is asked for)
+                                     Dim Sent = Dialogs.Answering(Sub() C(F, "TlbSend").PerformClick())
+                                     Assert.Contains(If(IO.Ports.SerialPort.GetPortNames.Length > 0, "Invalid license key.", "لطفا درگاه مشخص گردد"), Sent)
                                  Finally
                                      Dialogs.Answering(Sub() F.Close())
                                  End Try
                              End Sub)
-        Assert.Equal({"9172 1 1"}, Rows("Select DetailCode2, InvCode, TGCode From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171"))
+        Assert.Equal({"9172 1 1 "}, Rows("Select DetailCode2, InvCode, TGCode, SerialNo From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171"))
         Assert.Equal({"1001 3 30*1", "1002 2 60*1", "1002 1 60*1"},
                      Rows("Select B.GoodCode, B.Amount, B.ItemDesc1 From GoodRDBase B Join GRDBHeader H On H.TypeNo = B.TypeNo And H.FinancYear = B.FinancYear And H.RDBaseNo = B.RDBaseNo Where H.TypeNo = 1805 And H.DetailCode1 = 9171 Order By B.Id"))
     End Sub
