@@ -228,3 +228,13 @@ BEGIN
     END
 END
 GO
+-- Goods with the type of their category (frmServices looks a code up here: catType 3 are services).
+CREATE VIEW GoodCat
+AS
+SELECT G.*, C.CatName, C.CatType FROM Good G JOIN GoodCategory C ON C.CatCode = G.CatCode
+GO
+-- Services: the goods of the categories of type 3 (frmServices' list, the services search).
+CREATE VIEW GoodS
+AS
+SELECT G.*, C.CatName FROM Good G JOIN GoodCategory C ON C.CatCode = G.CatCode WHERE C.CatType = 3
+GO

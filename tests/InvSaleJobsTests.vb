@@ -79,4 +79,30 @@ Public Class InvSaleJobsTests
         Assert.Equal({"1001 3 30*1", "1002 2 60*1", "1002 1 60*1"},
                      Rows("Select B.GoodCode, B.Amount, B.ItemDesc1 From GoodRDBase B Join GRDBHeader H On H.TypeNo = B.TypeNo And H.FinancYear = B.FinancYear And H.RDBaseNo = B.RDBaseNo Where H.TypeNo = 1805 And H.DetailCode1 = 9171 Order By B.Id"))
     End Sub
+
+    ' Services (frmServices) of a services category (type 3, as frmCategory defines one): a new code is saved into Good;
+    ' an empty name and a code of another system's category are refused.
+    <Fact>
+    Public Sub ServiceOfAServicesCategoryIsSavedAndOtherSystemsCodesAreRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Good Where GoodCode = N'S9171' Delete From GoodCategory Where CatCode = 9171" &
+                                   " Insert Into GoodCategory (CatCode, CatName, CatType) Values (9171, N'خدمات فني', 3)")
+               End Sub)
+        MainTests.FromRibbon("انبار", "معرفي خدمات",
+                             Sub(F)
+                                 Dim Code = C(F, "GoodCode")
+                                 Assert.Equal(9171, CInt(C(F, "cmbCatCode").SelectedValue))
+                                 C(F, "cmdIns").PerformClick()
+                                 Code.Text = "1001"
+                                 Assert.Equal({"اين كد براي ساير سيستمها رزرو شده است."}, Dialogs.Answering(Sub() Members.Invoke(Code, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                                 Code.Text = "S9171"
+                                 Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(Code, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                                 C(F, "CountUnit").Text = "ساعت" : C(F, "SaleFee").Text = "250000"
+                                 Assert.Equal({".شرح كالا را وارد كنيد"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 C(F, "GoodName").Text = "تعمير دستگاه"
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                             End Sub)
+        Assert.Equal({"9171 تعمير دستگاه ساعت 250000"}, Rows("Select CatCode, GoodName, CountUnit, SaleFee From GoodS Where GoodCode = N'S9171'"))
+    End Sub
 End Class

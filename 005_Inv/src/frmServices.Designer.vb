@@ -690,6 +690,7 @@ Partial Class frmServices
         '
         'cmbCatCode
         '
+        Me.cmbCatCode.DataSource = Me.adcGoodCatSource
         Me.cmbCatCode.DisplayMember = "CatName"
         Me.cmbCatCode.FormattingEnabled = True
         Me.cmbCatCode.Location = New System.Drawing.Point(168, 2)

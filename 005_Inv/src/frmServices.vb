@@ -539,6 +539,22 @@ err:
         cond = " GoodCode = '" & GoodCode.Text.Replace("'", "''") & "' "
         CatTyp = CatCode.Text
         RSC = UseX("Good", cond)
+        ' A new code is inserted, a found one updated (the fields the form shows).
+        Dim Cmd As New SqlClient.SqlCommand(If(RSC.Rows.Count = 0,
+            "INSERT INTO Good (GoodCode, CatCode, GoodName, CountUnit, SecondUnit, UnitsRatio, StandardFee, SaleFee, Fee2, Fee3, SaleArz, Arz2, Arz3, Standard) VALUES (@GoodCode, @CatCode, @GoodName, @CountUnit, @SecondUnit, @UnitsRatio, @StandardFee, @SaleFee, @Fee2, @Fee3, @SaleArz, @Arz2, @Arz3, @Standard)",
+            "UPDATE Good SET CatCode = @CatCode, GoodName = @GoodName, CountUnit = @CountUnit, SecondUnit = @SecondUnit, UnitsRatio = @UnitsRatio, StandardFee = @StandardFee, SaleFee = @SaleFee, Fee2 = @Fee2, Fee3 = @Fee3, SaleArz = @SaleArz, Arz2 = @Arz2, Arz3 = @Arz3, Standard = @Standard WHERE GoodCode = @GoodCode"), Pub1.MyCn)
+        Dim Values() As Object = {Trim(GoodCode.Text), CatTyp, Trim(GoodName.Text), Trim(CountUnit.Text), Trim(SecondUnit.Text), Val(Ratio.Text), Val(StandardFee.Text), Val(SaleFee.Text), Val(Fee2.Text), Val(Fee3.Text),
+                                  If(dcmSaleArz.SelectedValue, DBNull.Value), If(dcmArz2.SelectedValue, DBNull.Value), If(dcmArz3.SelectedValue, DBNull.Value), chkStandard.CheckState = CheckState.Checked}
+        For Each P As String In Split("GoodCode CatCode GoodName CountUnit SecondUnit UnitsRatio StandardFee SaleFee Fee2 Fee3 SaleArz Arz2 Arz3 Standard")
+            Cmd.Parameters.AddWithValue("@" & P, Values(Cmd.Parameters.Count))
+        Next
+        Try
+            Cmd.ExecuteNonQuery()
+        Catch Ex As SqlClient.SqlException
+            Msg(Ex.Message)
+            Format_()
+            Exit Sub
+        End Try
         With RSC
             ' With no Good row for this code, the count goes up and the form returns to browse
             ' state.
