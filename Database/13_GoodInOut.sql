@@ -40,10 +40,12 @@ CREATE TABLE GoodRDType (
     momEstimationFlag bit NOT NULL DEFAULT 0,
     momOpCode int NULL,
     PricingType smallint NULL, -- 0: takes no part in pricing, 1: priced by its voucher, 2: at the average (NULL: by RDType)
+    ActiveFlag bit NOT NULL DEFAULT 1,
+    estimate bit NOT NULL DEFAULT 0, -- its vouchers are listed for a price estimate (005 frmEstRep)
     PRIMARY KEY (RDType, RecDlvType)
 )
 GO
-INSERT INTO GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, BackFlag, RDClassCode) VALUES (1, 101, N'رسيد خريد', 0, 1)
+INSERT INTO GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, BackFlag, RDClassCode, estimate) VALUES (1, 101, N'رسيد خريد', 0, 1, 1)
 INSERT INTO GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, BackFlag, RDClassCode) VALUES (2, 201, N'حواله مصرف', 0, 2)
 GO
 -- Sub-types of a receipt/delivery type (the combo dcmSubType; hidden when a type has none).

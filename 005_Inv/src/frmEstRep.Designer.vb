@@ -130,6 +130,7 @@ Partial Class frmEstRep
 		'
 		Me.RecDlvType.DataSource = Me.adcRecDlvTypeSource
 		Me.RecDlvType.DisplayMember = "RecDlvTypeDsc"
+		Me.RecDlvType.ValueMember = "RecDlvType"
 		Me.RecDlvType.FormattingEnabled = true
 		Me.RecDlvType.Location = New System.Drawing.Point(168, 104)
 		Me.RecDlvType.Name = "RecDlvType"
@@ -139,7 +140,8 @@ Partial Class frmEstRep
 		'Inv
 		'
 		Me.Inv.DataSource = Me.adcInvSource
-		Me.Inv.DisplayMember = "RecDlvTypeDsc"
+		Me.Inv.DisplayMember = "InvName"
+		Me.Inv.ValueMember = "InvCode"
 		Me.Inv.FormattingEnabled = true
 		Me.Inv.Location = New System.Drawing.Point(168, 69)
 		Me.Inv.Name = "Inv"
