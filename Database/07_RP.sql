@@ -287,16 +287,23 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 2, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 2, 402, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 2, 403)
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 2, 404)
+-- Each is booked on its account (cheques received, the bank for cheques paid, the cash box for cash); the ribbon opens cash as DevType 0.
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 112, N'اسناد دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 112)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11201, N'اسناد دريافتني', 112, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11201)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11102, N'بانك', 111, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11102)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 11102, 2, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 11101, 2, 403)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 11101, 2, 404)
 GO
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 2, N'وصول شده', 0, 401)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 3, N'برگشتي', 0, 401)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 2, N'پاس شده', 0, 402)
+-- Cash has one status; frmRecPay_new takes a non-cheque device's DocOpCode from it.
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (3, 1, N'دريافت شده', 1, 403)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (4, 1, N'پرداخت شده', 1, 404)
 GO
 -- Bank accounts for the bank reconciliation screens: the detail accounts of the bank class (26, as frmCheqDefMain lists banks).
 CREATE VIEW R_vwBanksDetCode

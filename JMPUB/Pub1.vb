@@ -385,7 +385,7 @@ Public Module Pub1
     ' 6 receipt/payment group, 10 personnel, 11 cost center.
     Public Enum enmSearchCode
         accDetail = 3
-        AccID = 101
+        AccID = 3
         Accounting = 102
         AccountingCodes = 103
         Acc_Code = 104

@@ -107,6 +107,8 @@ Public Class frmMain
 1|معرفي قيمت محصول براي گروه مشتريان|Sale|Sale.frmdetailgroupGoodFee|outcall()
 4|دريافت|RP|RP.frmRecPay_new|accessOpCode=1;outcall(1,1)
 4|پرداخت|RP|RP.frmRecPay_new|accessOpCode=2;outcall(2,1)
+4|دريافت نقدي|RP|RP.frmRecPay_new|accessOpCode=1;outcall(1,0)
+4|پرداخت نقدي|RP|RP.frmRecPay_new|accessOpCode=2;outcall(2,0)
 4|تغيير وضعيت دريافتي|RP|RP.frmStatusChange|accessOpCode=3;outcall(1,-1,-1,-1,1)
 4|تغيير وضعيت پرداختي|RP|RP.frmStatusChange|accessOpCode=3;outcall(2,-1,-1,-1,1)
 4|تعريف دسته چك|RP|RP.frmCheqDefMain|

@@ -1,0 +1,91 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 007_RP as its ribbon tab "دريافت و پرداخت" opens it: receipts and payments with their vouchers, cheque statuses, cheque books, banks, sources and uses.
+Public Class RPJobsTests
+    ' A customer and a supplier (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
+    Private Shared Sub Seeded()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402) Delete From RecPayType Where RPID In (9401, 9402) " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري نقدي', 3) " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9402, N'تامين كننده چكي', 3) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول از مشتري', 11301) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9402, 2, N'پرداخت به تامين كننده', 11301)")
+    End Sub
+
+    ' Runs an action answering its message boxes and the error list (Errdlg); returns their texts.
+    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+        Dim Errs As New List(Of String)
+        Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
+                                                       For Each L As ListBox In F.Controls.Find("lstErrors", True)
+                                                           Errs.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                       Next
+                                                       F.Close()
+                                                   End Sub)
+        Return Boxes.Concat(Errs).ToList()
+    End Function
+
+    ' F2 in the payer/payee box opens the detail search: the user types part of the name, searches and takes the row.
+    Private Shared Function Searched(ByVal F As RP.frmRecPay_new, ByVal Name As String) As List(Of String)
+        Return Dialogs.Answering(Of frmDescSearch)(Sub() Members.Invoke(F, "DetailCode1_KeyDown", F.DetailCode1, New KeyEventArgs(Keys.F2)),
+                                                   Sub(S)
+                                                       S.Description.Text = Name
+                                                       S.Command1.PerformClick()
+                                                       S.cmdOk.PerformClick()
+                                                   End Sub)
+    End Function
+
+    ' One row of the voucher: the source/use chosen from its list, the payer/payee by search, the amount; the row button puts it in the grid.
+    Private Shared Sub Row(ByVal F As RP.frmRecPay_new, ByVal RPID As Integer, ByVal Payer As String, ByVal Price As Decimal, ByVal Desc As String)
+        F.RPDsc.Value = RPID
+        Assert.True(F.DetailCode1.Visible)
+        Assert.Empty(Searched(F, Payer))
+        Members.Invoke(F, "DetailCode1_Leave", F.DetailCode1, EventArgs.Empty)
+        F.RowPrice.Value = Price
+        F.RowDesc.Text = Desc
+        Assert.Empty(Shown(Sub() F.cmdRowSave.PerformClick()))
+    End Sub
+
+    ' The voucher's lines as "account:detail:debit:credit", in order.
+    Private Shared Function Voucher(ByVal F As RP.frmRecPay_new) As String
+        Return String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, IsNull(I.DetailAccCode, 0), I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join RecPay R On R.idAutoDoc = I.idAutoDoc " &
+                                               "Where R.FinancYear = N'1405' And R.DevID = " & CInt(F.DeviceType.SelectedValue) & " And R.ReceiveNo = " & Val(F.ReceiveNo.Text) & " Order By I.DebtPrice Desc, I.CredPrice Desc").Rows.Cast(Of DataRow).
+                           Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3))))
+    End Function
+
+    <Fact>
+    Public Sub CashReceiptFromACustomerFoundBySearchWritesTheVoucherAndItsCashLine()
+        Seeded()
+        MainTests.FromRibbon("دريافت و پرداخت", "دريافت نقدي", Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 750000
+            F.Description.Text = "دريافت نقدي از مشتري"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 500000, "قسط اول")
+            Row(F, 9401, "مشتري نقدي", 250000, "قسط دوم")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("11101:0:750000:0 11301:9401:0:500000 11301:9401:0:250000", Voucher(F))
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChequePaymentToASupplierFoundBySearchWritesTheChequeItsStatusAndTheVoucher()
+        Seeded()
+        MainTests.FromRibbon("دريافت و پرداخت", "پرداخت", Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 3000000
+            F.Description.Text = "پرداخت چكي به تامين كننده"
+            F.CheqNo.Text = "940201"
+            F.StrCheqDate.Text = "1405/11/20"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9402, "تامين كننده", 3000000, "بابت خريد")
+            F.SerialNo.Text = "12345"
+            Assert.Equal({"شماره چک صیادی به صورت صحیح وارد گردد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            F.SerialNo.Text = "1234567890123456"
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("11301:9402:3000000:0 11102:0:0:3000000", Voucher(F))
+            Assert.Equal("940201 1405/11/20 1", String.Join(" ", SQLLib.SelectX("Select R.CheqNo, R.strCheqDate, S.StatusCode From RecPay R Inner Join R_RPStatus S On S.idRP = R.idRP Where R.DevID = 2 And R.ReceiveNo = " & Val(F.ReceiveNo.Text)).Rows(0).ItemArray))
+        End Sub)
+    End Sub
+End Class
