@@ -94,7 +94,7 @@ CREATE TABLE RecPay (
     SerialNo nvarchar(50) NULL,
     BankName nvarchar(100) NULL,
     CheqStatus smallint NULL,
-    DetailCode2 int NULL,
+    DetailCode2 int NULL DEFAULT 0,
     cheqDate int NULL,
     strCheqDate nvarchar(10) NULL,
     Arz int NULL,
@@ -287,23 +287,54 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
--- Each is booked on its account (cheques received, the bank for cheques paid, the cash box for cash); the ribbon opens cash as DevType 0.
+-- Each is booked on its account (cheques received, cheques payable, the cash box for cash); the ribbon opens cash as DevType 0.
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 112, N'اسناد دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 112)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11201, N'اسناد دريافتني', 112, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11201)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11102, N'بانك', 111, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11102)
+INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 3, N'بدهي ها', 1 WHERE NOT EXISTS (SELECT 1 FROM A_AccGroup WHERE GrpCode = 3)
+INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 32, N'بدهي هاي جاري', 3 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 32)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 321, N'اسناد پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 321)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32101, N'اسناد پرداختني', 321, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32101)
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 11102, 2, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 32101, 2, 402, N'شماره چك', N'تاريخ سررسيد')
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 11101, 2, 403)
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 11101, 2, 404)
 GO
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 2, N'وصول شده', 0, 401)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 3, N'برگشتي', 0, 401)
+-- A later status is booked on its own account: a cheque collected or paid goes to the bank, a bounced one back to the customer.
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 2, N'وصول شده', 0, 401, 11102)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 3, N'برگشتي', 0, 401, 11301)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 2, N'پاس شده', 0, 402)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 2, N'پاس شده', 0, 402, 11102)
 -- Cash has one status; frmRecPay_new takes a non-cheque device's DocOpCode from it.
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (3, 1, N'دريافت شده', 1, 403)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (4, 1, N'پرداخت شده', 1, 404)
+GO
+-- The status changes a cheque may take (frmStatusChange): from FStatus to TStatus, asking for a detail account named DetailName and, with SUFlag, a source/use.
+CREATE TABLE R_StatusChange (
+    DevID smallint NOT NULL,
+    FStatus smallint NOT NULL,
+    TStatus smallint NOT NULL,
+    DocOpCode int NULL,
+    DetailName nvarchar(50) NULL,
+    SUFlag bit NOT NULL DEFAULT 0,
+    PRIMARY KEY (DevID, FStatus, TStatus)
+)
+GO
+CREATE VIEW R_vwStatusChange
+AS
+SELECT C.DevID AS DevId, C.FStatus, C.TStatus, T.StatusName AS TStatusName, ISNULL(C.DocOpCode, T.DocOpCode) AS DocOpCode, C.DetailName, C.SUFlag
+FROM R_StatusChange C INNER JOIN R_StatusType T ON T.DevID = C.DevID AND T.StatusCode = C.TStatus
+GO
+-- The statuses a cheque can leave (the "from" list).
+CREATE VIEW R_vwFStatus
+AS
+SELECT S.DevID, S.StatusCode, S.StatusName FROM R_StatusType S
+WHERE EXISTS (SELECT 1 FROM R_StatusChange C WHERE C.DevID = S.DevID AND C.FStatus = S.StatusCode)
+GO
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (1, 1, 3, N'مشتري')
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
 GO
 -- Bank accounts for the bank reconciliation screens: the detail accounts of the bank class (26, as frmCheqDefMain lists banks).
 CREATE VIEW R_vwBanksDetCode

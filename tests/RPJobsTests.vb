@@ -84,8 +84,45 @@ Public Class RPJobsTests
             Assert.Equal({"شماره چک صیادی به صورت صحیح وارد گردد"}, Shown(Sub() F.cmdSave.PerformClick()))
             F.SerialNo.Text = "1234567890123456"
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
-            Assert.Equal("11301:9402:3000000:0 11102:0:0:3000000", Voucher(F))
+            Assert.Equal("11301:9402:3000000:0 32101:0:0:3000000", Voucher(F))
             Assert.Equal("940201 1405/11/20 1", String.Join(" ", SQLLib.SelectX("Select R.CheqNo, R.strCheqDate, S.StatusCode From RecPay R Inner Join R_RPStatus S On S.idRP = R.idRP Where R.DevID = 2 And R.ReceiveNo = " & Val(F.ReceiveNo.Text)).Rows(0).ItemArray))
         End Sub)
+    End Sub
+
+    ' A received cheque of the customer entered from the ribbon's receipt screen; returns its receipt number.
+    Private Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal) As Integer
+        Dim No = 0
+        MainTests.FromRibbon("دريافت و پرداخت", "دريافت", Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = Price
+            F.CheqNo.Text = CheqNo
+            F.SerialNo.Text = "99887766" & CheqNo.PadLeft(8, "0"c)
+            F.StrCheqDate.Text = "1405/12/10"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", Price, "چك مشتري")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            No = CInt(F.ReceiveNo.Text)
+        End Sub)
+        Return No
+    End Function
+
+    <Fact>
+    Public Sub ReceivedChequeCollectedThroughStatusChangeMovesItToTheBankWithItsVoucher()
+        Seeded()
+        Dim No = ChequeReceived("940301", 1200000)
+        MainTests.FromRibbon("دريافت و پرداخت", "تغيير وضعيت دريافتي", Sub(G)
+            Dim F = CType(G, RP.frmStatusChange)
+            Assert.Equal("در جريان وصول", F.FStatus.Text)
+            Assert.Equal("وصول شده", F.TStatus.Text)
+            Assert.Equal({".ليست خالي است"}, Shown(Sub() F.cmdOk.PerformClick()))
+            F.txtCheqNo.Text = "940301"
+            Assert.Empty(Shown(Sub() F.cmdLoad.PerformClick()))
+            Assert.Equal(2, F.fgList1.Rows)
+            Assert.Empty(Shown(Sub() F.cnb1.PerformClick()))
+            Assert.Equal({"اتمام عملیات"}, Shown(Sub() F.cmdOk.PerformClick()))
+        End Sub)
+        Assert.Equal(2, CInt(TestDb.Scalar("Select lastStatus From RecPay Where DevID = 1 And ReceiveNo = " & No)))
+        Assert.Equal("11102:1200000:0 11201:0:1200000", String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Inner Join RecPay R On R.idRP = S.idRP " &
+                                                                        "Where R.DevID = 1 And R.ReceiveNo = " & No & " And S.StatusCode = 2 Order By I.DebtPrice Desc").Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & ":" & CDec(R(2)))))
     End Sub
 End Class

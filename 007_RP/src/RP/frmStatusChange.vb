@@ -709,7 +709,7 @@ Err_Renamed:
         End If
 
         If SUse.Visible Then
-            Dim dt As DataTable = UseX("RecPayType", "RPCode = " & RPCode & " and RPID = " & SUse.Value & " And BaseType IS NOT NULL")
+            Dim dt As DataTable = UseX("RecPayType", "RPCode = " & RPCode & " and RPID = " & Val(NullCheck(SUse.Value, 0)) & " And BaseType IS NOT NULL")
             If dt.Rows.Count > 0 Then
                 Me.lblBaseTitle.Visible = True
                 Me.txtBaseNo.Visible = True
@@ -750,7 +750,7 @@ Err_Renamed:
     End Sub
     Private Sub SUse_Formatting(ByVal sender As Object, ByVal e As C1.Win.C1Input.FormatEventArgs) Handles SUse.Formatting
         On Error Resume Next
-        RSSUse = UseX("R_vwRPTypeDsc", "RPCode = " & IIf(RPCode = 1, 2, 1) & " AND RPID = " & SUse.Value)
+        RSSUse = UseX("R_vwRPTypeDsc", "RPCode = " & IIf(RPCode = 1, 2, 1) & " AND RPID = " & Val(NullCheck(SUse.Value, 0)))
         If RSSUse.Rows.Count > 0 Then
             e.Text = RSSUse.Rows(0)("RPDsc")
             If NullCheck(RSSUse.Rows(0)("BaseType"), 0) <> 0 Then
