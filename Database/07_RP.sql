@@ -191,8 +191,8 @@ FROM RecPayItem I LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccId
 GO
 CREATE VIEW RecPayV
 AS
-SELECT R.*, D.DevName, I.RPID, T.RPDsc, I.RowPrice, I.RowDesc, I.DetailCode1, DA.DetailAccDesc AS DetailDesc1
-FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID LEFT JOIN RecPayItem I ON I.idRP = R.idRP
+SELECT R.*, D.DevName, S.StatusName AS lastStatusName, I.RPID, T.RPDsc, I.RowPrice, I.RowDesc, I.DetailCode1, DA.DetailAccDesc AS DetailDesc1
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID LEFT JOIN R_StatusType S ON S.DevID = R.DevID AND S.StatusCode = R.lastStatus LEFT JOIN RecPayItem I ON I.idRP = R.idRP
     LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_DetailAccIdent DA ON DA.DetailAccCode = I.DetailCode1
 GO
 -- Inserts the voucher of a device: @Fields/@Values are the caller's column list and values; the number is @ReceiveNo or the next free one of the year and device.

@@ -125,4 +125,36 @@ Public Class RPJobsTests
         Assert.Equal("11102:1200000:0 11201:0:1200000", String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Inner Join RecPay R On R.idRP = S.idRP " &
                                                                         "Where R.DevID = 1 And R.ReceiveNo = " & No & " And S.StatusCode = 2 Order By I.DebtPrice Desc").Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & ":" & CDec(R(2)))))
     End Sub
+
+    ' Types a cell of a classic grid as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    <Fact>
+    Public Sub ChequeBookOfABankIsSavedFromItsListAndACountOfZeroIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'بانك ملت شعبه مركزي', 26)")
+        MainTests.FromRibbon("دريافت و پرداخت", "تعريف دسته چك", Sub(G)
+            Dim F = CType(G, RP.frmCheqDefMain)
+            Dim N = F.fgList.Rows
+            F.cmdMod.PerformClick()
+            F._Command1_3.PerformClick()
+            Assert.Equal(N + 1, F.fgList.Rows)
+            Typed(F.fgList, N, 2, "9411●بانك ملت شعبه مركزي")
+            Typed(F.fgList, N, 3, "0")
+            Typed(F.fgList, N, 4, "0")
+            Typed(F.fgList, N, 5, "7700100")
+            Assert.Equal({"تعداد چک دسته چک صحیح واردگردد"}, Shown(Sub() F._Command1_1.PerformClick()))
+            Typed(F.fgList, N, 3, "50")
+            Assert.Empty(Shown(Sub() F._Command1_1.PerformClick()))
+            Assert.Equal("بانك ملت شعبه مركزي 50 7700100", String.Join(" ", Enumerable.Range(1, F.fgList.Rows - 1).Where(Function(R) F.fgList.TextMatrix(R, 10) = "9411").
+                                                                              Select(Function(R) F.fgList.TextMatrix(R, 2) & " " & F.fgList.TextMatrix(R, 3) & " " & F.fgList.TextMatrix(R, 5))))
+        End Sub)
+        Assert.Equal("7700100 50 True", String.Join(" ", SQLLib.SelectX("Select CheqNo, PCount, CheqStatus From ChequeSerials Where DetailCode2 = 9411").Rows(0).ItemArray))
+    End Sub
 End Class
