@@ -157,4 +157,35 @@ Public Class RPJobsTests
         End Sub)
         Assert.Equal("7700100 50 True", String.Join(" ", SQLLib.SelectX("Select CheqNo, PCount, CheqStatus From ChequeSerials Where DetailCode2 = 9411").Rows(0).ItemArray))
     End Sub
+
+    <Fact>
+    Public Sub BankNameAddedToTheListIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From RecBank Where BankName = N'بانك تجارت آزمون'")
+        MainTests.FromRibbon("دريافت و پرداخت", "معرفي بانكها", Sub(G)
+            Dim F = CType(G, RP.frmRecBank)
+            Dim N = F.fgList.Rows
+            F._Command1_3.PerformClick()
+            Typed(F.fgList, N, 1, "بانك تجارت آزمون")
+            Assert.Equal({".اطلاعات ثبت گرديد"}, Shown(Sub() F._Command1_1.PerformClick()))
+            Assert.Equal(N + 1, F.fgList.Rows)
+        End Sub)
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From RecBank Where BankName = N'بانك تجارت آزمون'")))
+    End Sub
+
+    <Fact>
+    Public Sub SourceOfReceiptsIsSavedWithItsAccountAndAnEmptyDescriptionIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9421")
+        MainTests.FromRibbon("دريافت و پرداخت", "معرفي منابع", Sub(G)
+            Dim F = CType(G, RP.frmSUse)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.RPID.Text = "9421"
+            F.AstCode.Text = "61101"
+            Assert.Equal({".شرح را وارد كنيد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            F.RPDsc.Text = "فروش اقساطي"
+            Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("1 فروش اقساطي 61101", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9421").Rows(0).ItemArray))
+    End Sub
 End Class
