@@ -52,6 +52,22 @@ AS
 SELECT G.GrpCode, G.RPCode, G.grpDesc, G.grpLevel, G.grpParentCode, P.grpDesc AS grpParentDesc
 FROM R_RpGroup G LEFT JOIN R_RpGroup P ON P.GrpCode = G.grpParentCode
 GO
+-- The groups a source/use can be put in (level 2, under a parent), and the level names the search shows.
+CREATE VIEW R_vwRPLeaveGroup
+AS
+SELECT * FROM R_vwRpGroup WHERE grpParentCode IS NOT NULL
+GO
+CREATE TABLE R_RPLevel (
+    levelCode smallint NOT NULL PRIMARY KEY,
+    levelName nvarchar(50) NOT NULL
+)
+GO
+-- frmSUseGroup adds groups at level 2 only: the parents (receipts, payments) come with the database.
+INSERT INTO R_RPLevel (levelCode, levelName) VALUES (1, N'گروه اصلي')
+INSERT INTO R_RPLevel (levelCode, levelName) VALUES (2, N'گروه فرعي')
+INSERT INTO R_RpGroup (GrpCode, RPCode, grpDesc, grpLevel, grpParentCode) VALUES (1, 1, N'منابع', 1, NULL)
+INSERT INTO R_RpGroup (GrpCode, RPCode, grpDesc, grpLevel, grpParentCode) VALUES (2, 2, N'مصارف', 1, NULL)
+GO
 -- Print layouts of a device: formType 0 the receipt/payment, 1 the status change.
 CREATE TABLE R_RPChapType (
     DevID smallint NOT NULL,

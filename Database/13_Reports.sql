@@ -295,6 +295,8 @@ INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (12, N'ج
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (13, N'جستجوی واحد', 'SELECT DepCode AS SCode, DepDesc AS SName FROM P_Chart')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (14, N'جستجوی سمت', 'SELECT idBase AS SCode, BaseDesc AS SName FROM P_Base WHERE BaseType = 22')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (15, N'جستجوی اموال', 'SELECT AssetNo AS SCode, AssetName AS SName FROM Ast_Asset')
+-- 007 frmSUseGroup's parent-group search (RPSku): the level-1 groups of sources and uses.
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (120, N'جستجوي گروه پدر منابع و مصارف', 'SELECT grpCode AS SCode, grpDesc AS SName FROM R_RpGroup WHERE grpParentCode IS NULL')
 GO
 -- Reports the parts open by number (filter screens: the caller runs the returned SELECT) and the report tree of InvAcc.
 INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (303, N'تعيين محدوده حركت روي اسناد', NULL, '------', 'GoodRecDlvV', 2, 1, 0, 0, N'فیلتر رسید و حواله')

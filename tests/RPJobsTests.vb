@@ -188,4 +188,22 @@ Public Class RPJobsTests
         End Sub)
         Assert.Equal("1 فروش اقساطي 61101", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9421").Rows(0).ItemArray))
     End Sub
+
+    <Fact>
+    Public Sub GroupOfSourcesIsSavedUnderItsParentAndAnEmptyDescriptionIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From R_RpGroup Where GrpCode = 9431")
+        MainTests.FromRibbon("دريافت و پرداخت", "معرفي گروه منابع مصارف", Sub(G)
+            Dim F = CType(G, RP.frmSUseGroup)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.txtGroupCode.Text = "9431"
+            F.txtParentCode.Text = "1"
+            Members.Invoke(F, "txtParentCode_KeyDown", F.txtParentCode, New KeyEventArgs(Keys.Enter))
+            Assert.Equal("منابع", F.txtParentDesc.Text)
+            Assert.Equal({".شرح گروه را وارد كنيد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            F.txtRPGroupDsc.Text = "وصول مطالبات"
+            Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("1 وصول مطالبات 2 1", String.Join(" ", SQLLib.SelectX("Select RPCode, grpDesc, grpLevel, grpParentCode From R_RpGroup Where GrpCode = 9431").Rows(0).ItemArray))
+    End Sub
 End Class

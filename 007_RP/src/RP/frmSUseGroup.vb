@@ -387,7 +387,8 @@ Err1:
     End Sub
 
     Private Sub txtParentDesc_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtParentDesc.TextChanged
-        If txtParentDesc.Text <> adcRPTypeSource.Current("grpParentDesc") Then
+        ' With no group yet there is no current row to compare with: the first group is a change too.
+        If adcRPTypeSource.Count = 0 OrElse txtParentDesc.Text <> adcRPTypeSource.Current("grpParentDesc") Then
             ModFlag = True
             cmdSave.Enabled = True
         End If
