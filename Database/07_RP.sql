@@ -20,6 +20,7 @@ CREATE TABLE R_Device (
     Desc3Flag bit NOT NULL DEFAULT 0,
     Desc4Flag bit NOT NULL DEFAULT 0,
     ArzFlag bit NOT NULL DEFAULT 0,
+    BankFlag bit NOT NULL DEFAULT 0,
     CRFileName nvarchar(100) NULL
 )
 GO
@@ -304,6 +305,7 @@ UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
 -- Each is booked on its account (cheques received, cheques payable, the cash box for cash); the ribbon opens cash as DevType 0.
+-- A paid cheque names its bank (Detail2, the detail accounts of the bank class type 26) and goes to the bank reconciliation (BankFlag).
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 112, N'اسناد دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 112)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11201, N'اسناد دريافتني', 112, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11201)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11102, N'بانك', 111, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11102)
@@ -312,7 +314,7 @@ INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 32, N'بده�
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 321, N'اسناد پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 321)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32101, N'اسناد پرداختني', 321, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32101)
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 32101, 2, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, Detail2Name, BankFlag, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 32101, 26, N'بانك', 1, 402, N'شماره چك', N'تاريخ سررسيد')
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 11101, 2, 403)
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 11101, 2, 404)
 GO
@@ -351,6 +353,13 @@ GO
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (1, 1, 3, N'مشتري')
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
+GO
+-- Instruments of a bank as the bank reconciliation (frmBankDif) lists them; BankDif as the number its grid compares with 0, BankDate the date the bank cleared it.
+CREATE VIEW RecPayHV
+AS
+SELECT R.idRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheqDate, R.cheqDate AS CheqDate, R.Price, R.DetailCode2, CAST(R.BankDif AS int) AS BankDif,
+    R.BankDifDateStr AS BankDate, D.DevName, D.dateName, D.BankFlag
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
 GO
 -- Bank accounts for the bank reconciliation screens: the detail accounts of the bank class (26, as frmCheqDefMain lists banks).
 CREATE VIEW R_vwBanksDetCode

@@ -48,6 +48,9 @@ INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (1, N'انبار
 GO
 INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (3, N'كاركنان')
 GO
+-- Banks (007 RP: the bank of a paid cheque, cheque books, bank reconciliation).
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (26, N'بانكها')
+GO
 -- Classes of goods categories (GoodCategory.CatclassCode; frmCategory).
 CREATE TABLE I_GoodCategoryClass (
     ClassCode smallint NOT NULL PRIMARY KEY,

@@ -4,10 +4,11 @@ Imports Xunit
 
 ' 007_RP as its ribbon tab "دريافت و پرداخت" opens it: receipts and payments with their vouchers, cheque statuses, cheque books, banks, sources and uses.
 Public Class RPJobsTests
-    ' A customer and a supplier (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
+    ' A customer, a supplier and a bank (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
     Private Shared Sub Seeded()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402) Delete From RecPayType Where RPID In (9401, 9402) " &
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9412) Delete From RecPayType Where RPID In (9401, 9402) " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9412, N'بانك صادرات جاري', 26) " &
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري نقدي', 3) " &
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9402, N'تامين كننده چكي', 3) " &
                         "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول از مشتري', 11301) " &
@@ -78,13 +79,16 @@ Public Class RPJobsTests
             F.Description.Text = "پرداخت چكي به تامين كننده"
             F.CheqNo.Text = "940201"
             F.StrCheqDate.Text = "1405/11/20"
+            F.DetailCode2.Text = "9412"
+            Members.Invoke(F, "DetailCode2_Leave", F.DetailCode2, EventArgs.Empty)
+            Assert.Equal("بانك صادرات جاري", F.DetailDesc2.Text)
             F.Branch.SelectedIndex = 0
             Row(F, 9402, "تامين كننده", 3000000, "بابت خريد")
             F.SerialNo.Text = "12345"
             Assert.Equal({"شماره چک صیادی به صورت صحیح وارد گردد"}, Shown(Sub() F.cmdSave.PerformClick()))
             F.SerialNo.Text = "1234567890123456"
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
-            Assert.Equal("11301:9402:3000000:0 32101:0:0:3000000", Voucher(F))
+            Assert.Equal("11301:9402:3000000:0 32101:9412:0:3000000", Voucher(F))
             Assert.Equal("940201 1405/11/20 1", String.Join(" ", SQLLib.SelectX("Select R.CheqNo, R.strCheqDate, S.StatusCode From RecPay R Inner Join R_RPStatus S On S.idRP = R.idRP Where R.DevID = 2 And R.ReceiveNo = " & Val(F.ReceiveNo.Text)).Rows(0).ItemArray))
         End Sub)
     End Sub
@@ -205,5 +209,50 @@ Public Class RPJobsTests
             Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
         End Sub)
         Assert.Equal("1 وصول مطالبات 2 1", String.Join(" ", SQLLib.SelectX("Select RPCode, grpDesc, grpLevel, grpParentCode From R_RpGroup Where GrpCode = 9431").Rows(0).ItemArray))
+    End Sub
+
+    ' Opens the N-th ribbon button of the tab with this caption (the two bank reconciliations share theirs), as MainTests.FromRibbon does.
+    Private Shared Sub FromRibbon(ByVal Button As String, ByVal N As Integer, ByVal Check As Action(Of Form))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "دريافت و پرداخت").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Where(Function(I) I.Text = Button).ElementAt(N)
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Check(M.MdiChildren.Single)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PaidChequeOfABankIsListedAndMarkedReconciled()
+        Seeded()
+        MainTests.FromRibbon("دريافت و پرداخت", "پرداخت", Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 4100000
+            F.CheqNo.Text = "940501"
+            F.SerialNo.Text = "1234567890940501"
+            F.StrCheqDate.Text = "1405/10/05"
+            F.DetailCode2.Text = "9412"
+            Members.Invoke(F, "DetailCode2_Leave", F.DetailCode2, EventArgs.Empty)
+            F.Branch.SelectedIndex = 0
+            Row(F, 9402, "تامين كننده", 4100000, "پيش پرداخت")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        FromRibbon("مغايرت بانكي", 0, Sub(G)
+            Dim F = CType(G, RP.frmBankDif)
+            F.Bank.SelectedValue = 9412
+            F.StrCheqDate2.Text = "1405/12/29"
+            F._BankDif_2.Checked = True
+            Assert.Empty(Shown(Sub() F.cmdRet.PerformClick()))
+            Dim R = Enumerable.Range(1, F.fgList.Rows - 1).Single(Function(I) F.fgList.TextMatrix(I, 1) = "940501")
+            Assert.Equal("4100000", F.fgList.TextMatrix(R, 3))
+            Typed(F.fgList, R, 5, "1")
+        End Sub)
+        Assert.True(CBool(TestDb.Scalar("Select BankDif From RecPay Where DevID = 2 And CheqNo = 940501")))
     End Sub
 End Class
