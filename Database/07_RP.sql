@@ -361,6 +361,29 @@ SELECT R.idRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheq
     R.BankDifDateStr AS BankDate, D.DevName, D.dateName, D.BankFlag
 FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
 GO
+-- The instruments as frmBankDiffNew looks them up by IdRP (whether one is reconciled before it clears it).
+CREATE VIEW RecPayHV_New
+AS
+SELECT R.idRP AS IdRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheqDate, R.Price, R.DetailCode2, R.BankDif, R.BankDifDate, R.BankDifDateStr FROM RecPay R
+GO
+-- The bank reconciliation (frmBankDiffNew) of one bank between two dates: the statement's first balance, the balance before the period
+-- (taken as reconciled; IdRP 0 so that its save touches no instrument), then the bank's instruments of the period by cheque date, receipts
+-- as debit and payments as credit; @Status 1 reconciled only, 0 not reconciled, -1 all. The screen computes the running balance (Man).
+CREATE PROCEDURE RP_spBankDiff @DetailCode int, @SDate int, @EDate int, @FirstMan decimal(18,0), @Status int
+AS
+SELECT 0 AS Ord, 0 AS RowId, CAST(NULL AS bigint) AS Number, CAST(NULL AS nvarchar(10)) AS RecDateStr, N'' AS DevName, N'مانده اول' AS Description, CAST(0 AS decimal(18,0)) AS Bedeh,
+    CAST(0 AS decimal(18,0)) AS Bestan, @FirstMan AS Man, CAST(NULL AS nvarchar(10)) AS BankDate, CAST(1 AS bit) AS BankDiff, 0 AS IdRP, 0 AS CheqDate
+UNION ALL
+SELECT 1, 0, NULL, NULL, N'', N'مانده قبل از دوره', ISNULL(SUM(CASE WHEN R.RPCode = 1 THEN R.Price ELSE 0 END), 0), ISNULL(SUM(CASE WHEN R.RPCode = 1 THEN 0 ELSE R.Price END), 0),
+    0, NULL, CAST(1 AS bit), 0, 0
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID WHERE R.DetailCode2 = @DetailCode AND D.BankFlag = 1 AND R.cheqDate < @SDate
+UNION ALL
+SELECT 2, 0, R.CheqNo, R.strCheqDate, D.DevName, R.Description, CASE WHEN R.RPCode = 1 THEN R.Price ELSE 0 END, CASE WHEN R.RPCode = 1 THEN 0 ELSE R.Price END,
+    0, R.BankDifDateStr, R.BankDif, R.idRP, R.cheqDate
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
+WHERE R.DetailCode2 = @DetailCode AND D.BankFlag = 1 AND R.cheqDate BETWEEN @SDate AND @EDate AND (@Status = -1 OR R.BankDif = @Status)
+ORDER BY Ord, CheqDate, IdRP
+GO
 -- Bank accounts for the bank reconciliation screens: the detail accounts of the bank class (26, as frmCheqDefMain lists banks).
 CREATE VIEW R_vwBanksDetCode
 AS

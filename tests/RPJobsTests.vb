@@ -228,21 +228,26 @@ Public Class RPJobsTests
                End Sub)
     End Sub
 
-    <Fact>
-    Public Sub PaidChequeOfABankIsListedAndMarkedReconciled()
-        Seeded()
+    ' A cheque of the bank 9412 paid to the supplier from the ribbon's payment screen.
+    Private Shared Sub ChequePaid(ByVal CheqNo As String, ByVal Price As Decimal, ByVal CheqDate As String)
         MainTests.FromRibbon("دريافت و پرداخت", "پرداخت", Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
-            F.ntxtPrice.Value = 4100000
-            F.CheqNo.Text = "940501"
-            F.SerialNo.Text = "1234567890940501"
-            F.StrCheqDate.Text = "1405/10/05"
+            F.ntxtPrice.Value = Price
+            F.CheqNo.Text = CheqNo
+            F.SerialNo.Text = "1234567890" & CheqNo
+            F.StrCheqDate.Text = CheqDate
             F.DetailCode2.Text = "9412"
             Members.Invoke(F, "DetailCode2_Leave", F.DetailCode2, EventArgs.Empty)
             F.Branch.SelectedIndex = 0
-            Row(F, 9402, "تامين كننده", 4100000, "پيش پرداخت")
+            Row(F, 9402, "تامين كننده", Price, "پيش پرداخت")
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PaidChequeOfABankIsListedAndMarkedReconciled()
+        Seeded()
+        ChequePaid("940501", 4100000, "1405/10/05")
         FromRibbon("مغايرت بانكي", 0, Sub(G)
             Dim F = CType(G, RP.frmBankDif)
             F.Bank.SelectedValue = 9412
@@ -254,5 +259,28 @@ Public Class RPJobsTests
             Typed(F.fgList, R, 5, "1")
         End Sub)
         Assert.True(CBool(TestDb.Scalar("Select BankDif From RecPay Where DevID = 2 And CheqNo = 940501")))
+    End Sub
+
+    <Fact>
+    Public Sub BankReconciliationListsTheBanksChequesWithARunningBalanceAndSavesTheTickedOnes()
+        Seeded()
+        ChequePaid("940601", 700000, "1405/11/01")
+        ChequePaid("940602", 300000, "1405/11/02")
+        FromRibbon("مغايرت بانكي", 1, Sub(G)
+            Dim F = CType(G, RP.frmBankDiffNew)
+            F.Bank.SelectedValue = 9412
+            F.StrCheqDate1.Text = "1405/11/01"
+            F.StrCheqDate2.Text = "1405/11/30"
+            F.txtFirstMan.Text = "5000000"
+            F._BankDif_2.Checked = True
+            Assert.Empty(Shown(Sub() F.cmdRet.PerformClick()))
+            Dim R = Enumerable.Range(0, F.EqGrid.RowCount).Single(Function(I) Convert.ToString(F.EqGrid.GetRowCellValue(I, "Number")) = "940602")
+            Assert.Equal(5000000D - 700000 - 300000, CDec(F.EqGrid.GetRowCellValue(R, "Man")))
+            F.EqGrid.SetRowCellValue(R, "BankDiff", True)
+            F.EqGrid.SetRowCellValue(R, "BankDate", "1405/11/05")
+            Assert.Equal({"آيا مطمئن هستيد؟", "اطلاعات ثبت شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("940601:False: 940602:True:1405/11/05", String.Join(" ", SQLLib.SelectX("Select CheqNo, BankDif, IsNull(BankDifDateStr, '') From RecPay Where DevID = 2 And CheqNo In (940601, 940602) Order By CheqNo").Rows.Cast(Of DataRow).
+                                                                            Select(Function(R) String.Join(":", R.ItemArray))))
     End Sub
 End Class

@@ -831,7 +831,7 @@ Partial Class frmBankDiffNew
         'ColBankDif
         '
         Me.ColBankDif.Caption = "كنترل"
-        Me.ColBankDif.FieldName = "BankDif"
+        Me.ColBankDif.FieldName = "BankDiff"
         Me.ColBankDif.Name = "ColBankDif"
         Me.ColBankDif.UnboundType = DevExpress.Data.UnboundColumnType.[Boolean]
         Me.ColBankDif.Visible = True

@@ -488,7 +488,7 @@ BadError:
                         ' A main row is marked only when every matched field agrees with the same
                         ' import row.
                         If jcolIndex = FieldNames.Length Then
-                            EqGrid.SetRowCellValue(j, "BankDif", True)
+                            EqGrid.SetRowCellValue(j, "BankDiff", True)
                             Exit For
                         End If
                     Next
