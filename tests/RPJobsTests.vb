@@ -11,7 +11,7 @@ Public Class RPJobsTests
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9412, N'بانك صادرات جاري', 26) " &
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري نقدي', 3) " &
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9402, N'تامين كننده چكي', 3) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول از مشتري', 11301) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول مطالبات مشتري', 11301) " &
                         "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9402, 2, N'پرداخت به تامين كننده', 11301)")
     End Sub
 
@@ -58,10 +58,10 @@ Public Class RPJobsTests
     <Fact>
     Public Sub CashReceiptFromACustomerFoundBySearchWritesTheVoucherAndItsCashLine()
         Seeded()
-        MainTests.FromRibbon("دريافت و پرداخت", "دريافت نقدي", Sub(G)
+        FromRibbon("دريافت نقدي", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 750000
-            F.Description.Text = "دريافت نقدي از مشتري"
+            F.Description.Text = "دريافت نقدي فروشگاه"
             F.Branch.SelectedIndex = 0
             Row(F, 9401, "مشتري نقدي", 500000, "قسط اول")
             Row(F, 9401, "مشتري نقدي", 250000, "قسط دوم")
@@ -73,7 +73,7 @@ Public Class RPJobsTests
     <Fact>
     Public Sub ChequePaymentToASupplierFoundBySearchWritesTheChequeItsStatusAndTheVoucher()
         Seeded()
-        MainTests.FromRibbon("دريافت و پرداخت", "پرداخت", Sub(G)
+        FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 3000000
             F.Description.Text = "پرداخت چكي به تامين كننده"
@@ -96,7 +96,7 @@ Public Class RPJobsTests
     ' A received cheque of the customer entered from the ribbon's receipt screen; returns its receipt number.
     Private Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal) As Integer
         Dim No = 0
-        MainTests.FromRibbon("دريافت و پرداخت", "دريافت", Sub(G)
+        FromRibbon("دريافت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = Price
             F.CheqNo.Text = CheqNo
@@ -114,7 +114,7 @@ Public Class RPJobsTests
     Public Sub ReceivedChequeCollectedThroughStatusChangeMovesItToTheBankWithItsVoucher()
         Seeded()
         Dim No = ChequeReceived("940301", 1200000)
-        MainTests.FromRibbon("دريافت و پرداخت", "تغيير وضعيت دريافتي", Sub(G)
+        FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
             Dim F = CType(G, RP.frmStatusChange)
             Assert.Equal("در جريان وصول", F.FStatus.Text)
             Assert.Equal("وصول شده", F.TStatus.Text)
@@ -143,7 +143,7 @@ Public Class RPJobsTests
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411 " &
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'بانك ملت شعبه مركزي', 26)")
-        MainTests.FromRibbon("دريافت و پرداخت", "تعريف دسته چك", Sub(G)
+        FromRibbon("تعريف دسته چك", 0, Sub(G)
             Dim F = CType(G, RP.frmCheqDefMain)
             Dim N = F.fgList.Rows
             F.cmdMod.PerformClick()
@@ -166,7 +166,7 @@ Public Class RPJobsTests
     Public Sub BankNameAddedToTheListIsSaved()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From RecBank Where BankName = N'بانك تجارت آزمون'")
-        MainTests.FromRibbon("دريافت و پرداخت", "معرفي بانكها", Sub(G)
+        FromRibbon("معرفي بانكها", 0, Sub(G)
             Dim F = CType(G, RP.frmRecBank)
             Dim N = F.fgList.Rows
             F._Command1_3.PerformClick()
@@ -181,7 +181,7 @@ Public Class RPJobsTests
     Public Sub SourceOfReceiptsIsSavedWithItsAccountAndAnEmptyDescriptionIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9421")
-        MainTests.FromRibbon("دريافت و پرداخت", "معرفي منابع", Sub(G)
+        FromRibbon("معرفي منابع", 0, Sub(G)
             Dim F = CType(G, RP.frmSUse)
             If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
             F.RPID.Text = "9421"
@@ -197,7 +197,7 @@ Public Class RPJobsTests
     Public Sub GroupOfSourcesIsSavedUnderItsParentAndAnEmptyDescriptionIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From R_RpGroup Where GrpCode = 9431")
-        MainTests.FromRibbon("دريافت و پرداخت", "معرفي گروه منابع مصارف", Sub(G)
+        FromRibbon("معرفي گروه منابع مصارف", 0, Sub(G)
             Dim F = CType(G, RP.frmSUseGroup)
             If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
             F.txtGroupCode.Text = "9431"
@@ -212,9 +212,13 @@ Public Class RPJobsTests
     End Sub
 
     ' Opens the N-th ribbon button of the tab with this caption (the two bank reconciliations share theirs), as MainTests.FromRibbon does.
+    ' frmRecPay_new takes its MDI parent from Application.OpenForms("frmMain"): a main window another test left open goes first.
     Private Shared Sub FromRibbon(ByVal Button As String, ByVal N As Integer, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   For Each Old As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.Name = "frmMain").ToList()
+                       Old.Dispose()
+                   Next
                    Dim M As New frmMain
                    Try
                        Dialogs.Answering(Sub() M.Show())
@@ -230,7 +234,7 @@ Public Class RPJobsTests
 
     ' A cheque of the bank 9412 paid to the supplier from the ribbon's payment screen.
     Private Shared Sub ChequePaid(ByVal CheqNo As String, ByVal Price As Decimal, ByVal CheqDate As String)
-        MainTests.FromRibbon("دريافت و پرداخت", "پرداخت", Sub(G)
+        FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = Price
             F.CheqNo.Text = CheqNo
