@@ -20,6 +20,7 @@ CREATE TABLE R_Device (
     Desc3Flag bit NOT NULL DEFAULT 0,
     Desc4Flag bit NOT NULL DEFAULT 0,
     ArzFlag bit NOT NULL DEFAULT 0,
+    BankFlag bit NOT NULL DEFAULT 0,
     CRFileName nvarchar(100) NULL
 )
 GO
@@ -51,6 +52,22 @@ CREATE VIEW R_vwRpGroup
 AS
 SELECT G.GrpCode, G.RPCode, G.grpDesc, G.grpLevel, G.grpParentCode, P.grpDesc AS grpParentDesc
 FROM R_RpGroup G LEFT JOIN R_RpGroup P ON P.GrpCode = G.grpParentCode
+GO
+-- The groups a source/use can be put in (level 2, under a parent), and the level names the search shows.
+CREATE VIEW R_vwRPLeaveGroup
+AS
+SELECT * FROM R_vwRpGroup WHERE grpParentCode IS NOT NULL
+GO
+CREATE TABLE R_RPLevel (
+    levelCode smallint NOT NULL PRIMARY KEY,
+    levelName nvarchar(50) NOT NULL
+)
+GO
+-- frmSUseGroup adds groups at level 2 only: the parents (receipts, payments) come with the database.
+INSERT INTO R_RPLevel (levelCode, levelName) VALUES (1, N'گروه اصلي')
+INSERT INTO R_RPLevel (levelCode, levelName) VALUES (2, N'گروه فرعي')
+INSERT INTO R_RpGroup (GrpCode, RPCode, grpDesc, grpLevel, grpParentCode) VALUES (1, 1, N'منابع', 1, NULL)
+INSERT INTO R_RpGroup (GrpCode, RPCode, grpDesc, grpLevel, grpParentCode) VALUES (2, 2, N'مصارف', 1, NULL)
 GO
 -- Print layouts of a device: formType 0 the receipt/payment, 1 the status change.
 CREATE TABLE R_RPChapType (
@@ -94,7 +111,7 @@ CREATE TABLE RecPay (
     SerialNo nvarchar(50) NULL,
     BankName nvarchar(100) NULL,
     CheqStatus smallint NULL,
-    DetailCode2 int NULL,
+    DetailCode2 int NULL DEFAULT 0,
     cheqDate int NULL,
     strCheqDate nvarchar(10) NULL,
     Arz int NULL,
@@ -191,8 +208,8 @@ FROM RecPayItem I LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccId
 GO
 CREATE VIEW RecPayV
 AS
-SELECT R.*, D.DevName, I.RPID, T.RPDsc, I.RowPrice, I.RowDesc, I.DetailCode1, DA.DetailAccDesc AS DetailDesc1
-FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID LEFT JOIN RecPayItem I ON I.idRP = R.idRP
+SELECT R.*, D.DevName, S.StatusName AS lastStatusName, I.RPID, T.RPDsc, I.RowPrice, I.RowDesc, I.DetailCode1, DA.DetailAccDesc AS DetailDesc1
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID LEFT JOIN R_StatusType S ON S.DevID = R.DevID AND S.StatusCode = R.lastStatus LEFT JOIN RecPayItem I ON I.idRP = R.idRP
     LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_DetailAccIdent DA ON DA.DetailAccCode = I.DetailCode1
 GO
 -- Inserts the voucher of a device: @Fields/@Values are the caller's column list and values; the number is @ReceiveNo or the next free one of the year and device.
@@ -287,16 +304,85 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 2, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 2, 402, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 2, 403)
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 2, 404)
+-- Each is booked on its account (cheques received, cheques payable, the cash box for cash); the ribbon opens cash as DevType 0.
+-- A paid cheque names its bank (Detail2, the detail accounts of the bank class type 26) and goes to the bank reconciliation (BankFlag).
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 112, N'اسناد دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 112)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11201, N'اسناد دريافتني', 112, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11201)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 11102, N'بانك', 111, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 11102)
+INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 3, N'بدهي ها', 1 WHERE NOT EXISTS (SELECT 1 FROM A_AccGroup WHERE GrpCode = 3)
+INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 32, N'بدهي هاي جاري', 3 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 32)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 321, N'اسناد پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 321)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32101, N'اسناد پرداختني', 321, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32101)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, Detail2Name, BankFlag, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 32101, 26, N'بانك', 1, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 11101, 2, 403)
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 11101, 2, 404)
 GO
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 2, N'وصول شده', 0, 401)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 3, N'برگشتي', 0, 401)
+-- A later status is booked on its own account: a cheque collected or paid goes to the bank, a bounced one back to the customer.
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 2, N'وصول شده', 0, 401, 11102)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 3, N'برگشتي', 0, 401, 11301)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 2, N'پاس شده', 0, 402)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 2, N'پاس شده', 0, 402, 11102)
+-- Cash has one status; frmRecPay_new takes a non-cheque device's DocOpCode from it.
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (3, 1, N'دريافت شده', 1, 403)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (4, 1, N'پرداخت شده', 1, 404)
+GO
+-- The status changes a cheque may take (frmStatusChange): from FStatus to TStatus, asking for a detail account named DetailName and, with SUFlag, a source/use.
+CREATE TABLE R_StatusChange (
+    DevID smallint NOT NULL,
+    FStatus smallint NOT NULL,
+    TStatus smallint NOT NULL,
+    DocOpCode int NULL,
+    DetailName nvarchar(50) NULL,
+    SUFlag bit NOT NULL DEFAULT 0,
+    PRIMARY KEY (DevID, FStatus, TStatus)
+)
+GO
+CREATE VIEW R_vwStatusChange
+AS
+SELECT C.DevID AS DevId, C.FStatus, C.TStatus, T.StatusName AS TStatusName, ISNULL(C.DocOpCode, T.DocOpCode) AS DocOpCode, C.DetailName, C.SUFlag
+FROM R_StatusChange C INNER JOIN R_StatusType T ON T.DevID = C.DevID AND T.StatusCode = C.TStatus
+GO
+-- The statuses a cheque can leave (the "from" list).
+CREATE VIEW R_vwFStatus
+AS
+SELECT S.DevID, S.StatusCode, S.StatusName FROM R_StatusType S
+WHERE EXISTS (SELECT 1 FROM R_StatusChange C WHERE C.DevID = S.DevID AND C.FStatus = S.StatusCode)
+GO
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (1, 1, 3, N'مشتري')
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
+GO
+-- Instruments of a bank as the bank reconciliation (frmBankDif) lists them; BankDif as the number its grid compares with 0, BankDate the date the bank cleared it.
+CREATE VIEW RecPayHV
+AS
+SELECT R.idRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheqDate, R.cheqDate AS CheqDate, R.Price, R.DetailCode2, CAST(R.BankDif AS int) AS BankDif,
+    R.BankDifDateStr AS BankDate, D.DevName, D.dateName, D.BankFlag
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
+GO
+-- The instruments as frmBankDiffNew looks them up by IdRP (whether one is reconciled before it clears it).
+CREATE VIEW RecPayHV_New
+AS
+SELECT R.idRP AS IdRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheqDate, R.Price, R.DetailCode2, R.BankDif, R.BankDifDate, R.BankDifDateStr FROM RecPay R
+GO
+-- The bank reconciliation (frmBankDiffNew) of one bank between two dates: the statement's first balance, the balance before the period
+-- (taken as reconciled; IdRP 0 so that its save touches no instrument), then the bank's instruments of the period by cheque date, receipts
+-- as debit and payments as credit; @Status 1 reconciled only, 0 not reconciled, -1 all. The screen computes the running balance (Man).
+CREATE PROCEDURE RP_spBankDiff @DetailCode int, @SDate int, @EDate int, @FirstMan decimal(18,0), @Status int
+AS
+SELECT 0 AS Ord, 0 AS RowId, CAST(NULL AS bigint) AS Number, CAST(NULL AS nvarchar(10)) AS RecDateStr, N'' AS DevName, N'مانده اول' AS Description, CAST(0 AS decimal(18,0)) AS Bedeh,
+    CAST(0 AS decimal(18,0)) AS Bestan, @FirstMan AS Man, CAST(NULL AS nvarchar(10)) AS BankDate, CAST(1 AS bit) AS BankDiff, 0 AS IdRP, 0 AS CheqDate
+UNION ALL
+SELECT 1, 0, NULL, NULL, N'', N'مانده قبل از دوره', ISNULL(SUM(CASE WHEN R.RPCode = 1 THEN R.Price ELSE 0 END), 0), ISNULL(SUM(CASE WHEN R.RPCode = 1 THEN 0 ELSE R.Price END), 0),
+    0, NULL, CAST(1 AS bit), 0, 0
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID WHERE R.DetailCode2 = @DetailCode AND D.BankFlag = 1 AND R.cheqDate < @SDate
+UNION ALL
+SELECT 2, 0, R.CheqNo, R.strCheqDate, D.DevName, R.Description, CASE WHEN R.RPCode = 1 THEN R.Price ELSE 0 END, CASE WHEN R.RPCode = 1 THEN 0 ELSE R.Price END,
+    0, R.BankDifDateStr, R.BankDif, R.idRP, R.cheqDate
+FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
+WHERE R.DetailCode2 = @DetailCode AND D.BankFlag = 1 AND R.cheqDate BETWEEN @SDate AND @EDate AND (@Status = -1 OR R.BankDif = @Status)
+ORDER BY Ord, CheqDate, IdRP
 GO
 -- Bank accounts for the bank reconciliation screens: the detail accounts of the bank class (26, as frmCheqDefMain lists banks).
 CREATE VIEW R_vwBanksDetCode

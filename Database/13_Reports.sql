@@ -295,6 +295,8 @@ INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (12, N'ج
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (13, N'جستجوی واحد', 'SELECT DepCode AS SCode, DepDesc AS SName FROM P_Chart')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (14, N'جستجوی سمت', 'SELECT idBase AS SCode, BaseDesc AS SName FROM P_Base WHERE BaseType = 22')
 INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (15, N'جستجوی اموال', 'SELECT AssetNo AS SCode, AssetName AS SName FROM Ast_Asset')
+-- 007 frmSUseGroup's parent-group search (RPSku): the level-1 groups of sources and uses.
+INSERT INTO Z_reportFieldSearch (fieldType, fieldDesc, viewSql) VALUES (120, N'جستجوي گروه پدر منابع و مصارف', 'SELECT grpCode AS SCode, grpDesc AS SName FROM R_RpGroup WHERE grpParentCode IS NULL')
 GO
 -- Reports the parts open by number (filter screens: the caller runs the returned SELECT) and the report tree of InvAcc.
 INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (303, N'تعيين محدوده حركت روي اسناد', NULL, '------', 'GoodRecDlvV', 2, 1, 0, 0, N'فیلتر رسید و حواله')
@@ -358,6 +360,7 @@ INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9503002
 GO
 -- Rows the code search and the goods report find: the warehouse's detail class, a goods category and two goods.
 INSERT INTO A_DetailClass (ClassCode, ClassDesc, ClassType) SELECT 1, N'انبارها', 1 WHERE NOT EXISTS (SELECT 1 FROM A_DetailClass WHERE ClassCode = 1)
+INSERT INTO A_DetailClass (ClassCode, ClassDesc, ClassType) SELECT 26, N'بانكها', 26 WHERE NOT EXISTS (SELECT 1 FROM A_DetailClass WHERE ClassCode = 26)
 INSERT INTO GoodCategory (CatCode, CatName, CatType) SELECT 1, N'مواد اوليه', 1 WHERE NOT EXISTS (SELECT 1 FROM GoodCategory WHERE CatCode = 1)
 INSERT INTO Good (GoodCode, GoodName, CatCode, CountUnit) SELECT N'1001', N'پيچ فولادي', 1, N'عدد' WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = N'1001')
 INSERT INTO Good (GoodCode, GoodName, CatCode, CountUnit) SELECT N'1002', N'مهره فولادي', 1, N'عدد' WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = N'1002')

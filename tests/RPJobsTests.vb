@@ -1,0 +1,290 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 007_RP as its ribbon tab "دريافت و پرداخت" opens it: receipts and payments with their vouchers, cheque statuses, cheque books, banks, sources and uses.
+Public Class RPJobsTests
+    ' A customer, a supplier and a bank (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
+    Private Shared Sub Seeded()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9412) Delete From RecPayType Where RPID In (9401, 9402) " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9412, N'بانك صادرات جاري', 26) " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري نقدي', 3) " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9402, N'تامين كننده چكي', 3) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول مطالبات مشتري', 11301) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9402, 2, N'پرداخت به تامين كننده', 11301)")
+    End Sub
+
+    ' Runs an action answering its message boxes and the error list (Errdlg); returns their texts.
+    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+        Dim Errs As New List(Of String)
+        Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
+                                                       For Each L As ListBox In F.Controls.Find("lstErrors", True)
+                                                           Errs.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                       Next
+                                                       F.Close()
+                                                   End Sub)
+        Return Boxes.Concat(Errs).ToList()
+    End Function
+
+    ' F2 in the payer/payee box opens the detail search: the user types part of the name, searches and takes the row.
+    Private Shared Function Searched(ByVal F As RP.frmRecPay_new, ByVal Name As String) As List(Of String)
+        Return Dialogs.Answering(Of frmDescSearch)(Sub() Members.Invoke(F, "DetailCode1_KeyDown", F.DetailCode1, New KeyEventArgs(Keys.F2)),
+                                                   Sub(S)
+                                                       S.Description.Text = Name
+                                                       S.Command1.PerformClick()
+                                                       S.cmdOk.PerformClick()
+                                                   End Sub)
+    End Function
+
+    ' One row of the voucher: the source/use chosen from its list, the payer/payee by search, the amount; the row button puts it in the grid.
+    Private Shared Sub Row(ByVal F As RP.frmRecPay_new, ByVal RPID As Integer, ByVal Payer As String, ByVal Price As Decimal, ByVal Desc As String)
+        F.RPDsc.Value = RPID
+        Assert.True(F.DetailCode1.Visible)
+        Assert.Empty(Searched(F, Payer))
+        Members.Invoke(F, "DetailCode1_Leave", F.DetailCode1, EventArgs.Empty)
+        F.RowPrice.Value = Price
+        F.RowDesc.Text = Desc
+        Assert.Empty(Shown(Sub() F.cmdRowSave.PerformClick()))
+    End Sub
+
+    ' The voucher's lines as "account:detail:debit:credit", in order.
+    Private Shared Function Voucher(ByVal F As RP.frmRecPay_new) As String
+        Return String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, IsNull(I.DetailAccCode, 0), I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join RecPay R On R.idAutoDoc = I.idAutoDoc " &
+                                               "Where R.FinancYear = N'1405' And R.DevID = " & CInt(F.DeviceType.SelectedValue) & " And R.ReceiveNo = " & Val(F.ReceiveNo.Text) & " Order By I.DebtPrice Desc, I.CredPrice Desc").Rows.Cast(Of DataRow).
+                           Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3))))
+    End Function
+
+    <Fact>
+    Public Sub CashReceiptFromACustomerFoundBySearchWritesTheVoucherAndItsCashLine()
+        Seeded()
+        FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 750000
+            F.Description.Text = "دريافت نقدي فروشگاه"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 500000, "قسط اول")
+            Row(F, 9401, "مشتري نقدي", 250000, "قسط دوم")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("11101:0:750000:0 11301:9401:0:500000 11301:9401:0:250000", Voucher(F))
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChequePaymentToASupplierFoundBySearchWritesTheChequeItsStatusAndTheVoucher()
+        Seeded()
+        FromRibbon("پرداخت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 3000000
+            F.Description.Text = "پرداخت چكي به تامين كننده"
+            F.CheqNo.Text = "940201"
+            F.StrCheqDate.Text = "1405/11/20"
+            F.DetailCode2.Text = "9412"
+            Members.Invoke(F, "DetailCode2_Leave", F.DetailCode2, EventArgs.Empty)
+            Assert.Equal("بانك صادرات جاري", F.DetailDesc2.Text)
+            F.Branch.SelectedIndex = 0
+            Row(F, 9402, "تامين كننده", 3000000, "بابت خريد")
+            F.SerialNo.Text = "12345"
+            Assert.Equal({"شماره چک صیادی به صورت صحیح وارد گردد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            F.SerialNo.Text = "1234567890123456"
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("11301:9402:3000000:0 32101:9412:0:3000000", Voucher(F))
+            Assert.Equal("940201 1405/11/20 1", String.Join(" ", SQLLib.SelectX("Select R.CheqNo, R.strCheqDate, S.StatusCode From RecPay R Inner Join R_RPStatus S On S.idRP = R.idRP Where R.DevID = 2 And R.ReceiveNo = " & Val(F.ReceiveNo.Text)).Rows(0).ItemArray))
+        End Sub)
+    End Sub
+
+    ' A received cheque of the customer entered from the ribbon's receipt screen; returns its receipt number.
+    Private Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal) As Integer
+        Dim No = 0
+        FromRibbon("دريافت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = Price
+            F.CheqNo.Text = CheqNo
+            F.SerialNo.Text = "99887766" & CheqNo.PadLeft(8, "0"c)
+            F.StrCheqDate.Text = "1405/12/10"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", Price, "چك مشتري")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            No = CInt(F.ReceiveNo.Text)
+        End Sub)
+        Return No
+    End Function
+
+    <Fact>
+    Public Sub ReceivedChequeCollectedThroughStatusChangeMovesItToTheBankWithItsVoucher()
+        Seeded()
+        Dim No = ChequeReceived("940301", 1200000)
+        FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
+            Dim F = CType(G, RP.frmStatusChange)
+            Assert.Equal("در جريان وصول", F.FStatus.Text)
+            Assert.Equal("وصول شده", F.TStatus.Text)
+            Assert.Equal({".ليست خالي است"}, Shown(Sub() F.cmdOk.PerformClick()))
+            F.txtCheqNo.Text = "940301"
+            Assert.Empty(Shown(Sub() F.cmdLoad.PerformClick()))
+            Assert.Equal(2, F.fgList1.Rows)
+            Assert.Empty(Shown(Sub() F.cnb1.PerformClick()))
+            Assert.Equal({"اتمام عملیات"}, Shown(Sub() F.cmdOk.PerformClick()))
+        End Sub)
+        Assert.Equal(2, CInt(TestDb.Scalar("Select lastStatus From RecPay Where DevID = 1 And ReceiveNo = " & No)))
+        Assert.Equal("11102:1200000:0 11201:0:1200000", String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Inner Join RecPay R On R.idRP = S.idRP " &
+                                                                        "Where R.DevID = 1 And R.ReceiveNo = " & No & " And S.StatusCode = 2 Order By I.DebtPrice Desc").Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & ":" & CDec(R(2)))))
+    End Sub
+
+    ' Types a cell of a classic grid as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    <Fact>
+    Public Sub ChequeBookOfABankIsSavedFromItsListAndACountOfZeroIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'بانك ملت شعبه مركزي', 26)")
+        FromRibbon("تعريف دسته چك", 0, Sub(G)
+            Dim F = CType(G, RP.frmCheqDefMain)
+            Dim N = F.fgList.Rows
+            F.cmdMod.PerformClick()
+            F._Command1_3.PerformClick()
+            Assert.Equal(N + 1, F.fgList.Rows)
+            Typed(F.fgList, N, 2, "9411●بانك ملت شعبه مركزي")
+            Typed(F.fgList, N, 3, "0")
+            Typed(F.fgList, N, 4, "0")
+            Typed(F.fgList, N, 5, "7700100")
+            Assert.Equal({"تعداد چک دسته چک صحیح واردگردد"}, Shown(Sub() F._Command1_1.PerformClick()))
+            Typed(F.fgList, N, 3, "50")
+            Assert.Empty(Shown(Sub() F._Command1_1.PerformClick()))
+            Assert.Equal("بانك ملت شعبه مركزي 50 7700100", String.Join(" ", Enumerable.Range(1, F.fgList.Rows - 1).Where(Function(R) F.fgList.TextMatrix(R, 10) = "9411").
+                                                                              Select(Function(R) F.fgList.TextMatrix(R, 2) & " " & F.fgList.TextMatrix(R, 3) & " " & F.fgList.TextMatrix(R, 5))))
+        End Sub)
+        Assert.Equal("7700100 50 True", String.Join(" ", SQLLib.SelectX("Select CheqNo, PCount, CheqStatus From ChequeSerials Where DetailCode2 = 9411").Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
+    Public Sub BankNameAddedToTheListIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From RecBank Where BankName = N'بانك تجارت آزمون'")
+        FromRibbon("معرفي بانكها", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecBank)
+            Dim N = F.fgList.Rows
+            F._Command1_3.PerformClick()
+            Typed(F.fgList, N, 1, "بانك تجارت آزمون")
+            Assert.Equal({".اطلاعات ثبت گرديد"}, Shown(Sub() F._Command1_1.PerformClick()))
+            Assert.Equal(N + 1, F.fgList.Rows)
+        End Sub)
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From RecBank Where BankName = N'بانك تجارت آزمون'")))
+    End Sub
+
+    <Fact>
+    Public Sub SourceOfReceiptsIsSavedWithItsAccountAndAnEmptyDescriptionIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9421")
+        FromRibbon("معرفي منابع", 0, Sub(G)
+            Dim F = CType(G, RP.frmSUse)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.RPID.Text = "9421"
+            F.AstCode.Text = "61101"
+            Assert.Equal({".شرح را وارد كنيد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            F.RPDsc.Text = "فروش اقساطي"
+            Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("1 فروش اقساطي 61101", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9421").Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
+    Public Sub GroupOfSourcesIsSavedUnderItsParentAndAnEmptyDescriptionIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From R_RpGroup Where GrpCode = 9431")
+        FromRibbon("معرفي گروه منابع مصارف", 0, Sub(G)
+            Dim F = CType(G, RP.frmSUseGroup)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.txtGroupCode.Text = "9431"
+            F.txtParentCode.Text = "1"
+            Members.Invoke(F, "txtParentCode_KeyDown", F.txtParentCode, New KeyEventArgs(Keys.Enter))
+            Assert.Equal("منابع", F.txtParentDesc.Text)
+            Assert.Equal({".شرح گروه را وارد كنيد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            F.txtRPGroupDsc.Text = "وصول مطالبات"
+            Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("1 وصول مطالبات 2 1", String.Join(" ", SQLLib.SelectX("Select RPCode, grpDesc, grpLevel, grpParentCode From R_RpGroup Where GrpCode = 9431").Rows(0).ItemArray))
+    End Sub
+
+    ' Opens the N-th ribbon button of the tab with this caption (the two bank reconciliations share theirs), as MainTests.FromRibbon does.
+    ' frmRecPay_new takes its MDI parent from Application.OpenForms("frmMain"): a main window another test left open goes first.
+    Private Shared Sub FromRibbon(ByVal Button As String, ByVal N As Integer, ByVal Check As Action(Of Form))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   For Each Old As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.Name = "frmMain").ToList()
+                       Old.Dispose()
+                   Next
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "دريافت و پرداخت").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Where(Function(I) I.Text = Button).ElementAt(N)
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Check(M.MdiChildren.Single)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ' A cheque of the bank 9412 paid to the supplier from the ribbon's payment screen.
+    Private Shared Sub ChequePaid(ByVal CheqNo As String, ByVal Price As Decimal, ByVal CheqDate As String)
+        FromRibbon("پرداخت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = Price
+            F.CheqNo.Text = CheqNo
+            F.SerialNo.Text = "1234567890" & CheqNo
+            F.StrCheqDate.Text = CheqDate
+            F.DetailCode2.Text = "9412"
+            Members.Invoke(F, "DetailCode2_Leave", F.DetailCode2, EventArgs.Empty)
+            F.Branch.SelectedIndex = 0
+            Row(F, 9402, "تامين كننده", Price, "پيش پرداخت")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PaidChequeOfABankIsListedAndMarkedReconciled()
+        Seeded()
+        ChequePaid("940501", 4100000, "1405/10/05")
+        FromRibbon("مغايرت بانكي", 0, Sub(G)
+            Dim F = CType(G, RP.frmBankDif)
+            F.Bank.SelectedValue = 9412
+            F.StrCheqDate2.Text = "1405/12/29"
+            F._BankDif_2.Checked = True
+            Assert.Empty(Shown(Sub() F.cmdRet.PerformClick()))
+            Dim R = Enumerable.Range(1, F.fgList.Rows - 1).Single(Function(I) F.fgList.TextMatrix(I, 1) = "940501")
+            Assert.Equal("4100000", F.fgList.TextMatrix(R, 3))
+            Typed(F.fgList, R, 5, "1")
+        End Sub)
+        Assert.True(CBool(TestDb.Scalar("Select BankDif From RecPay Where DevID = 2 And CheqNo = 940501")))
+    End Sub
+
+    <Fact>
+    Public Sub BankReconciliationListsTheBanksChequesWithARunningBalanceAndSavesTheTickedOnes()
+        Seeded()
+        ChequePaid("940601", 700000, "1405/11/01")
+        ChequePaid("940602", 300000, "1405/11/02")
+        FromRibbon("مغايرت بانكي", 1, Sub(G)
+            Dim F = CType(G, RP.frmBankDiffNew)
+            F.Bank.SelectedValue = 9412
+            F.StrCheqDate1.Text = "1405/11/01"
+            F.StrCheqDate2.Text = "1405/11/30"
+            F.txtFirstMan.Text = "5000000"
+            F._BankDif_2.Checked = True
+            Assert.Empty(Shown(Sub() F.cmdRet.PerformClick()))
+            Dim R = Enumerable.Range(0, F.EqGrid.RowCount).Single(Function(I) Convert.ToString(F.EqGrid.GetRowCellValue(I, "Number")) = "940602")
+            Assert.Equal(5000000D - 700000 - 300000, CDec(F.EqGrid.GetRowCellValue(R, "Man")))
+            F.EqGrid.SetRowCellValue(R, "BankDiff", True)
+            F.EqGrid.SetRowCellValue(R, "BankDate", "1405/11/05")
+            Assert.Equal({"آيا مطمئن هستيد؟", "اطلاعات ثبت شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("940601:False: 940602:True:1405/11/05", String.Join(" ", SQLLib.SelectX("Select CheqNo, BankDif, IsNull(BankDifDateStr, '') From RecPay Where DevID = 2 And CheqNo In (940601, 940602) Order By CheqNo").Rows.Cast(Of DataRow).
+                                                                            Select(Function(R) String.Join(":", R.ItemArray))))
+    End Sub
+End Class
