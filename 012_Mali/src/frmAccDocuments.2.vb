@@ -398,7 +398,7 @@ L1:
         cond = " FinancYear = '" & Replace(FinancYear.Text, "'", "''") & "' And TempDocNo = " & Val(TempDocNo.Text)
         ' Only drafts, where AlDocNo is 0, are deleted. Any other voucher is left alone and the
         ' function returns False.
-        If AlDocNo.Text = 0 Then
+        If Val(AlDocNo.Text) = 0 Then
 
 
             ' Items are deleted before the voucher header that they belong to.

@@ -194,7 +194,7 @@ Partial Friend Class frmAccDocuments
 
     End Sub
 
-    Private Function save() As Boolean
+    Private Function save(ByVal tr As SqlTransaction) As Boolean
         Err.Clear()
         On Error GoTo L1
 
@@ -230,6 +230,14 @@ Partial Friend Class frmAccDocuments
                 ' add data to buffer whit out save dara in sql server
 
                 On Error Resume Next
+                ' The header set above is written to the table here: inserted when new, rewritten on edit.
+                Dim cmdDoc As New SqlCommand(If(Cstate = JMPUB.Pub1.enmFormState.Add, "Insert Into A_AccDocuments (Financyear, TempDocNo, DocDesc, DocDate, strDocDate, AlDocNo, TotalDocNo, AutoFlag, SystemCode, UserCode, OKUserCode) Values (@Financyear, @TempDocNo, @DocDesc, @DocDate, @strDocDate, @AlDocNo, @TotalDocNo, @AutoFlag, @SystemCode, @UserCode, @OKUserCode)",
+                    "Update A_AccDocuments Set DocDesc = @DocDesc, DocDate = @DocDate, strDocDate = @strDocDate, AlDocNo = @AlDocNo, TotalDocNo = @TotalDocNo, AutoFlag = @AutoFlag, SystemCode = @SystemCode, UserCode = @UserCode, OKUserCode = @OKUserCode Where Financyear = @Financyear And TempDocNo = @TempDocNo"), JMPUB.Pub1.MyCn, tr)
+                For Each fld As String In {"Financyear", "TempDocNo", "DocDesc", "DocDate", "strDocDate", "AlDocNo", "TotalDocNo", "AutoFlag", "SystemCode", "UserCode", "OKUserCode"}
+                    cmdDoc.Parameters.AddWithValue("@" & fld, A_AccDocuments(0)(fld))
+                Next
+                cmdDoc.ExecuteNonQuery()
+                A_AccDocuments(0).EndEdit()
                 .Table.AcceptChanges()
             End With
             If Err.Number = 0 Then 'check is save successful 
@@ -445,7 +453,7 @@ L1:
             ' save fails, nothing is committed and the transaction is rolled back at L0.
             tr = JMPUB.Pub1.MyCn.BeginTransaction()
             MyTrans = True
-            If save() Then
+            If save(tr) Then
                 tr.Commit()
                 Call JMPUB.Message.Msg(1, MsgBoxStyle.Information + MsgBoxStyle.SystemModal)
                 If Not FirstLast Then adcdoc.ResetCurrentItem()

@@ -452,7 +452,7 @@ Partial Class frmAccDocuments
         '
         Me._Toolbar1_Button2.AutoSize = False
         Me._Toolbar1_Button2.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button2.Name = "_Toolbar1_Button2"
+        Me._Toolbar1_Button2.Name = "Exit"
         Me._Toolbar1_Button2.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button2.ToolTipText = "خروج"
         '
@@ -467,7 +467,7 @@ Partial Class frmAccDocuments
         Me._Toolbar1_Button4.AutoSize = False
         Me._Toolbar1_Button4.Enabled = False
         Me._Toolbar1_Button4.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button4.Name = "_Toolbar1_Button4"
+        Me._Toolbar1_Button4.Name = "Issu"
         Me._Toolbar1_Button4.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button4.ToolTipText = "چاپ"
         '
@@ -476,7 +476,7 @@ Partial Class frmAccDocuments
         Me._Toolbar1_Button5.AutoSize = False
         Me._Toolbar1_Button5.Enabled = False
         Me._Toolbar1_Button5.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button5.Name = "_Toolbar1_Button5"
+        Me._Toolbar1_Button5.Name = "Del"
         Me._Toolbar1_Button5.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button5.ToolTipText = "حذف"
         '
@@ -490,7 +490,7 @@ Partial Class frmAccDocuments
         '
         Me._Toolbar1_Button7.AutoSize = False
         Me._Toolbar1_Button7.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button7.Name = "_Toolbar1_Button7"
+        Me._Toolbar1_Button7.Name = "Load"
         Me._Toolbar1_Button7.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button7.ToolTipText = "بازيابي پيش"
         '
@@ -499,7 +499,7 @@ Partial Class frmAccDocuments
         Me._Toolbar1_Button8.AutoSize = False
         Me._Toolbar1_Button8.Enabled = False
         Me._Toolbar1_Button8.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button8.Name = "_Toolbar1_Button8"
+        Me._Toolbar1_Button8.Name = "PreSave"
         Me._Toolbar1_Button8.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button8.ToolTipText = "ثبت پيش نويس"
         '
@@ -508,7 +508,7 @@ Partial Class frmAccDocuments
         Me._Toolbar1_Button9.AutoSize = False
         Me._Toolbar1_Button9.Enabled = False
         Me._Toolbar1_Button9.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button9.Name = "_Toolbar1_Button9"
+        Me._Toolbar1_Button9.Name = "SaveAs"
         Me._Toolbar1_Button9.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button9.ToolTipText = "ثبت سند مشابه"
         '
@@ -517,7 +517,7 @@ Partial Class frmAccDocuments
         Me._Toolbar1_Button10.AutoSize = False
         Me._Toolbar1_Button10.Enabled = False
         Me._Toolbar1_Button10.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
-        Me._Toolbar1_Button10.Name = "_Toolbar1_Button10"
+        Me._Toolbar1_Button10.Name = "MyIssu"
         Me._Toolbar1_Button10.Size = New System.Drawing.Size(44, 22)
         Me._Toolbar1_Button10.ToolTipText = "چاپ سه ستوني اختصاصي"
         '

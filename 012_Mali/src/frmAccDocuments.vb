@@ -109,14 +109,10 @@ Partial Friend Class frmAccDocuments
 
     Dim A_AccDocMaxNo As DataView
     Dim A_AccDocuments As DataView
-    ''' <summary>
-    ''' This one is created with the form. A_DetailAccIdent and adcdoc stay Nothing until something
-    ''' assigns them, so check them before use.
-    ''' </summary>
     Dim A_AccDocItems As New BindingSource
     Dim A_AstDsc As DataView
     Dim A_AstDsc_Open As Boolean
-    Dim A_DetailAccIdent As BindingSource
+    Dim A_DetailAccIdent As New BindingSource
     Dim A_DetailAccIdent_Open As Boolean
     Dim m_AstCode As String
     Dim m_DetailCode As String

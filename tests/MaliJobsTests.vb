@@ -1,0 +1,121 @@
+Imports JMPUB
+Imports Xunit
+
+' 012_Mali's jobs from the ribbon's "مالي" tab as a user takes them: the voucher typed by hand, the fiscal year, the legal books, the detail code, the drill-downs.
+Public Class MaliJobsTests
+    Public Sub New()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   ' The subsidiary accounts take the detail class "انبارها" (as 014's frmAstIdentDetailAllow allows it).
+                   SQLLib.ExecuteX("Delete From A_AstDetAllow Where ClassCode = 1 And AstAccCode In (11101, 11301, 61101) " &
+                                   "Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Select AstAccCode, 1, 1 From A_AstAccIdent Where AstAccCode In (11101, 11301, 61101)")
+               End Sub)
+    End Sub
+
+    ' Clicks the tab's button of that caption (the last of that name) and hands the screen it opened to Check.
+    Friend Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
+        Ui.Run(Sub()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Last(Function(I) I.Text = Button)
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Check(M.MdiChildren.Single)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ' Runs Act answering each message box with its first button (Yes / OK); returns their texts.
+    Friend Shared Function Yes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Ui.Run(Sub()
+                   Dim Tm As New Timer With {.Interval = 300}
+                   AddHandler Tm.Tick, Sub()
+                                           For Each B As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                               If B.GetType.Name.Contains("MessageBox") Then
+                                                   Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                                   B.Controls.OfType(Of Button).First.PerformClick()
+                                               ElseIf B.Modal Then
+                                                   ' The error list (Errdlg) and any other dialog: its texts, then closed.
+                                                   For Each L As ListBox In B.Controls.Find("lstErrors", True)
+                                                       Texts.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                   Next
+                                                   B.Close()
+                                               End If
+                                           Next
+                                       End Sub
+                   Tm.Start()
+                   Try
+                       Act()
+                   Finally
+                       Tm.Dispose()
+                   End Try
+               End Sub)
+        Return Texts
+    End Function
+
+    ' Presses a key in a box (its KeyDown, as the keyboard raises it).
+    Private Shared Sub Key(ByVal C As Control, ByVal K As Keys)
+        Members.Invoke(C, "OnKeyDown", New KeyEventArgs(K))
+    End Sub
+
+    ' Types a grid cell as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        G.FinishEditing()
+    End Sub
+
+    Private Shared Function Lines(ByVal No As Integer) As String()
+        Return SQLLib.SelectX("Select AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow").Rows.Cast(Of DataRow).
+               Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2) & " " & Val(CStr(R(3))) & " " & Val(CStr(R(4))))).ToArray()
+    End Function
+
+    ' A voucher of three lines typed by hand is saved (the third line takes the balance), edited (an unbalanced edit is refused first) and deleted from the toolbar.
+    <Fact>
+    Public Sub VoucherTypedByHandIsSavedEditedAndDeleted()
+        FromRibbon("صدور سند", Sub(F)
+            Dim D = CType(F, Mali.frmAccDocuments)
+            Dim No As Integer = 0
+            Try
+                D.TempDocNo.Text = "جديد"
+                Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
+                D.SemiDocDate.Text = "1405/11/25" : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
+                D.DocDesc.Text = "خريد نسيه و پرداخت"
+                Assert.Empty(Dialogs.Answering(Sub()
+                                                   Typed(D.fgList, 1, 2, "11301") : Typed(D.fgList, 1, 1, "1001") : Typed(D.fgList, 1, 3, "فروش به مشتري") : Typed(D.fgList, 1, 4, "7000000")
+                                                   Typed(D.fgList, 2, 2, "11101") : Typed(D.fgList, 2, 1, "1001") : Typed(D.fgList, 2, 4, "3000000")
+                                                   Typed(D.fgList, 3, 2, "61101") : Typed(D.fgList, 3, 1, "1001")
+                                                   Assert.Equal("10000000", D.fgList.TextMatrix(3, 5))
+                                                   Typed(D.fgList, 3, 5, D.fgList.TextMatrix(3, 5))
+                                               End Sub))
+                Assert.Equal("0", D.Remain.Text)
+                Dim Saved = Yes(Sub() D.cmdSave.PerformClick())
+                Assert.Equal({".ثبت انجام شد"}, Saved)
+                No = CInt(D.TempDocNo.Text)
+                Assert.Equal({"11301 1001 فروش به مشتري 7000000 0", "11101 1001 فروش به مشتري 3000000 0", "61101 1001 فروش به مشتري 0 10000000"}, Lines(No))
+                Assert.Equal({"خريد نسيه و پرداخت", "20420"}, SQLLib.SelectX("Select DocDesc, DocDate From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No).Rows(0).ItemArray.Select(Function(V) CStr(V)).ToArray())
+
+                ' Edit: the cash line goes to 4,000,000; unbalanced it is refused, with the sales line at 11,000,000 it is saved.
+                Typed(D.fgList, 2, 4, "4000000")
+                Assert.Equal({"سند بالانس نيست"}, Yes(Sub() D.cmdSave.PerformClick()).Select(Function(S) S.Trim).ToArray())
+                Typed(D.fgList, 3, 5, "11000000")
+                Assert.Equal(Saved, Yes(Sub() D.cmdSave.PerformClick()))
+                Assert.Equal({"11301 1001 فروش به مشتري 7000000 0", "11101 1001 فروش به مشتري 4000000 0", "61101 1001 فروش به مشتري 0 11000000"}, Lines(No))
+
+                ' Delete from the toolbar, answering Yes.
+                Dim Texts = Yes(Sub() D.Toolbar1.Items("Del").PerformClick())
+                Assert.Equal("آيا مي  خواهيد حذف شود؟", Texts(0))
+                Assert.Contains("حذف شد", Texts(1))
+                Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
+                Assert.Empty(Lines(No))
+            Finally
+                If No > 0 Then SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No)
+            End Try
+        End Sub)
+    End Sub
+End Class
