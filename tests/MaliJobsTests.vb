@@ -118,4 +118,29 @@ Public Class MaliJobsTests
             End Try
         End Sub)
     End Sub
+    ' The fiscal year 1406: an empty year is refused, an existing one (1405) shows its dates and can't be saved again, 1406 gets its dates and is saved;
+    ' the closing screen then opens on 1405 and 1406 without saying 1406 is missing.
+    <Fact>
+    Public Sub FiscalYearDefinedThenTheClosingScreenOpens()
+        Try
+            FromRibbon("تعريف سال مالي", Sub(F)
+                Dim Y = CType(F, Mali.frmAccFinYear)
+                Y.dcmFinancYear.Text = "1405" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+                Assert.Equal({"1405/01/01", "1405/12/29", False}, {Y.startDate.Text, Y.endDate.Text, CObj(Y.cmdSave.Enabled)})
+                Y.dcmFinancYear.Text = "1406" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+                Assert.Equal({"1406/01/01", "1406/12/29", True}, {Y.startDate.Text, Y.endDate.Text, CObj(Y.cmdSave.Enabled)})
+                Y.dcmFinancYear.Text = ""
+                Assert.Equal({"سال مالي را وارد كنيد"}, Yes(Sub() Y.cmdSave.PerformClick()))
+                Y.dcmFinancYear.Text = "1406" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+                Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, Yes(Sub() Y.cmdSave.PerformClick()))
+                Assert.Equal({"20455", "20819", "1406", "0"}, SQLLib.SelectX("Select StartDate, EndDate, FinancRow, StartDocNo From A_FinancYearInf Where FinancYear = N'1406'").Rows(0).ItemArray.Select(Function(V) CStr(V)).ToArray())
+            End Sub)
+            FromRibbon("سند اختتاميه و افتتاحيه", Sub(F)
+                Dim C = CType(F, Mali.frmAccCloseDoc)
+                Assert.Equal({"1405/12/29", "1406/01/01"}, {C.EDocDate.Text, C.SDocDate.Text})
+            End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406'"))
+        End Try
+    End Sub
 End Class
