@@ -143,4 +143,52 @@ Public Class MaliJobsTests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406'"))
         End Try
     End Sub
+    ' Posting to the legal books: a range holding an unconfirmed voucher is refused; the two confirmed vouchers get the next permanent numbers
+    ' and the next total number; taking the books back sets both to 0 again (an empty number is refused first).
+    <Fact>
+    Public Sub LegalBooksPostedAndTakenBack()
+        Ui.Run(Sub()
+                   Dim Sql = "Exec A_spDeleteDoc N'1405', 9931 Exec A_spDeleteDoc N'1405', 9932 Exec A_spDeleteDoc N'1405', 9933 "
+                   For Each D In {(9931, 20094, "1405/01/05", 2), (9932, 20095, "1405/01/06", 2), (9933, 20096, "1405/01/07", 0)}
+                       Sql &= "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, DocStatus, SystemCode, UserCode) Values (N'1405', " & D.Item1 & ", N'سند " & D.Item1 & "', " & D.Item2 & ", N'" & D.Item3 & "', " & D.Item4 & ", 20, 1) " &
+                              "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', " & D.Item1 & ", 11101, 1001, N'نقد', 1000000, 0) " &
+                              "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', " & D.Item1 & ", 61101, 1001, N'نقد', 0, 1000000) "
+                   Next
+                   SQLLib.ExecuteX(Sql)
+               End Sub)
+        Dim Al As Integer, Tot As Integer
+        Try
+            FromRibbon("ثبت در دفاتر قانوني", Sub(F)
+                Dim T = CType(F, Mali.frmTotalDoc)
+                Al = CInt(TestDb.Scalar("Select IsNull(Max(AlDocNo), 0) From A_AccDocuments Where FinancYear = N'1405'"))
+                Tot = CInt(TestDb.Scalar("Select IsNull(Max(TotalDocNo), 0) From A_AccDocuments Where FinancYear = N'1405'")) + 1
+                Assert.Equal({"1405/01/05", Tot.ToString}, {T.StartDate.Text, T.totalno.Text})
+                T.End_Date.Text = "1405/01/07"
+                Assert.Equal({".برخي اسناد در اين محدوده تاييد نشده‌اند"}, Yes(Sub() T.cmdLoad.PerformClick()))
+                T.End_Date.Text = "1405/01/06"
+                Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
+                Assert.Equal({(Al + 1) & " 9931 1405/01/05", (Al + 2) & " 9932 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
+                Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
+            End Sub)
+            Assert.Equal({"9931 " & (Al + 1) & " " & Tot, "9932 " & (Al + 2) & " " & Tot, "9933 0 0"}, Numbers())
+            FromRibbon("برگشت دفاتر قانوني", Sub(F)
+                Dim B = CType(F, Mali.frmTotalDocBack)
+                Assert.Equal({Tot.ToString, Tot.ToString}, {B.FromNo.Text, B.ToNo.Text})
+                B.ToNo.Text = ""
+                Assert.Equal({" شماره انتها را وارد كنيد"}, Yes(Sub() B.cmdBack.PerformClick()))
+                B.ToNo.Text = Tot.ToString
+                Assert.Contains(".برگشت دفاتر با موفقيت انجام شد", Yes(Sub() B.cmdBack.PerformClick()))
+            End Sub)
+            Assert.Equal({"9931 0 0", "9932 0 0", "9933 0 0"}, Numbers())
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9931 Exec A_spDeleteDoc N'1405', 9932 Exec A_spDeleteDoc N'1405', 9933"))
+        End Try
+    End Sub
+
+    Private Shared Function Numbers() As String()
+        Dim N As String() = Nothing
+        Ui.Run(Sub() N = SQLLib.SelectX("Select TempDocNo, AlDocNo, TotalDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo Between 9931 And 9933 Order By TempDocNo").Rows.Cast(Of DataRow).
+                         Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
+        Return N
+    End Function
 End Class
