@@ -579,3 +579,17 @@ BEGIN
     END
 END
 GO
+GO
+-- 011 invoice list
+-- FrmFactHeader's print (SaleFact4.rpt): invoice @FactNo of type @TypeNo and year @FinancYear, a row per line with its header, good and names.
+CREATE FUNCTION dbo.FactfnChapone (@TypeNo smallint, @FinancYear int, @FactNo int)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT f.TypeNo, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, v.InvName, f.DetailCode1, f.DetailDesc1, f.DetailCode2, f.DetailDesc2,
+           f.FactPrice, f.AddTotal, f.RedTotal, f.GoodTotal, f.FactRowId, f.GoodCode, g.GoodName, g.CountUnit, f.Amount, f.fee AS Fee, f.Price, f.AddPercent, f.RedPercent, f.RowDesc
+    FROM FactV f
+    LEFT JOIN Good g ON g.GoodCode = f.GoodCode
+    LEFT JOIN Inventory v ON v.InvCode = f.InvCode
+    WHERE f.TypeNo = @TypeNo AND f.FinancYear = CAST(@FinancYear AS nvarchar(4)) AND f.FactNo = @FactNo
+)
