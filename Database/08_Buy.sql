@@ -30,7 +30,7 @@ END
 GO
 CREATE VIEW GoodV
 AS
-SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode, g.BatchFlag
 FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID
 GO
 -- The parts of a delimited list, one row each.

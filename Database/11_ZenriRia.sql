@@ -51,6 +51,15 @@ CREATE TABLE S_PromotionPermisionPGroup (
     PGroupDesc nvarchar(200) NULL
 )
 GO
+-- Who a promotion's permissions (PClassID 1: 1 centres, 2 customers) and a ban or quota (PClassID 2: 3 centres, 4 visitors, 5 customers,
+-- 6 customer groups) are for; the entry screens list the codes of the group chosen.
+INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (1, N'مراکز توزیع', 1)
+INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (2, N'مشتریان', 1)
+INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (3, N'مراکز توزیع', 2)
+INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (4, N'ویزیتورها', 2)
+INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (5, N'مشتریان', 2)
+INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (6, N'گروه مشتریان', 2)
+GO
 CREATE TABLE S_PromotionHeader (
     PromotionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     PromotionName nvarchar(200) NULL,
@@ -92,6 +101,7 @@ CREATE TABLE S_ProhibitGoodSale (
     DateCancelLog nvarchar(10) NULL,
     PCode nvarchar(20) NOT NULL,
     PGroupID int NOT NULL,
+    PGroupDesc nvarchar(200) NULL,
     Description nvarchar(500) NULL
 )
 GO
@@ -108,6 +118,7 @@ CREATE TABLE S_ProhibitGoodRet (
     DateCancelLog nvarchar(10) NULL,
     PCode nvarchar(20) NOT NULL,
     PGroupID int NOT NULL,
+    PGroupDesc nvarchar(200) NULL,
     Description nvarchar(500) NULL
 )
 GO
@@ -475,8 +486,21 @@ BEGIN
     SELECT * FROM dbo.S_Fn_OrderPrizes(@IdGrdb, (SELECT StrDate FROM GRDBHeader WHERE idGRDB = @IdGrdb))
 END
 GO
+-- Goods banned from sale (S_ProhibitGoodSale, active) on @Date to a centre (group 3), visitor (4), customer (5) or the customer's group (6,
+-- by its name PGroupDesc).
+CREATE FUNCTION dbo.S_Fn_ProhibitedGoods (@Date nvarchar(10), @InvCode int, @VisitorID int, @CustomerID int)
+RETURNS TABLE
+AS
+RETURN (
+    SELECT DISTINCT p.GoodCode FROM S_ProhibitGoodSale p
+    WHERE p.StatusID = 1 AND @Date BETWEEN p.StartDate AND p.EndDate
+      AND ((p.PGroupID = 3 AND p.PCode = CAST(@InvCode AS nvarchar(20))) OR (p.PGroupID = 4 AND p.PCode = CAST(@VisitorID AS nvarchar(20)))
+        OR (p.PGroupID = 5 AND p.PCode = CAST(@CustomerID AS nvarchar(20)))
+        OR (p.PGroupID = 6 AND p.PGroupDesc = (SELECT c.EMail FROM CompanyPersonIdent c WHERE c.CompanyCode = @CustomerID)))
+)
+GO
 -- FrmOrderEntry: saves a new customer order (request TypeNo 1805) dated today with its lines (@tblorder) and the prizes chosen (@dtPrize) of
--- what it earns. @OK 1 saved; 0 with @ErrorMessage.
+-- what it earns. @OK 1 saved; 0 with @ErrorMessage (none of its goods, or a good banned from sale to it).
 CREATE PROCEDURE dbo.S_Ins_Order @tblorder dbo.OrderTable READONLY, @InvCode int, @CustomerID int, @OK int OUTPUT, @VisitorID int,
     @dtPrize dbo.PrizeDetailID READONLY, @ErrorMessage nvarchar(300) OUTPUT, @Desc nvarchar(500), @TGCode nvarchar(10)
 AS
@@ -488,6 +512,10 @@ BEGIN
         SET @ErrorMessage = N'کالایی برای سفارش انتخاب نشده است'
         RETURN
     END
+    SET @ErrorMessage = NULL
+    SELECT TOP 1 @ErrorMessage = N'کالای ' + o.ProductID + N' برای این سفارش ممنوع الفروش است'
+    FROM @tblorder o JOIN dbo.S_Fn_ProhibitedGoods(@StrDate, @InvCode, @VisitorID, @CustomerID) p ON p.GoodCode = o.ProductID WHERE o.ProdQty > 0
+    IF @ErrorMessage IS NOT NULL RETURN
     SET @FinancYear = SUBSTRING(@StrDate, 1, 4)
     SELECT @RDBaseNo = ISNULL(MAX(RDBaseNo), 0) + 1 FROM GRDBHeader WHERE TypeNo = 1805 AND FinancYear = @FinancYear
     INSERT INTO GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, DetailCode2, InvCode, TGCode, Description, [time])
@@ -516,6 +544,9 @@ BEGIN
         SET @ErrorMessage = N'درخواست باز با این شماره یافت نشد'
     ELSE IF NOT EXISTS (SELECT 1 FROM @tblorder WHERE ProdQty > 0)
         SET @ErrorMessage = N'کالایی برای سفارش انتخاب نشده است'
+    ELSE IF EXISTS (SELECT 1 FROM @tblorder o JOIN dbo.S_Fn_ProhibitedGoods(@StrDate, @InvCode, @VisitorID, @CustomerID) p ON p.GoodCode = o.ProductID WHERE o.ProdQty > 0)
+        SELECT TOP 1 @ErrorMessage = N'کالای ' + o.ProductID + N' برای این سفارش ممنوع الفروش است'
+        FROM @tblorder o JOIN dbo.S_Fn_ProhibitedGoods(@StrDate, @InvCode, @VisitorID, @CustomerID) p ON p.GoodCode = o.ProductID WHERE o.ProdQty > 0
     ELSE
     BEGIN
         UPDATE GRDBHeader SET InvCode = @InvCode, DetailCode1 = @CustomerID, DetailCode2 = @VisitorID, Description = @Desc WHERE idGRDB = @id

@@ -16,8 +16,8 @@ Public Class ZenriRiaJobsTests
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9401, N'مشتري پخش')" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'ويزيتور پخش')" &
-                                   " Insert Into Good (GoodCode, GoodName, SaleFee) Values (N'Z9401', N'كالاي پخش يك', 1000)" &
-                                   " Insert Into Good (GoodCode, GoodName, SaleFee) Values (N'Z9402', N'كالاي پخش دو', 2000)" &
+                                   " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
+                                   " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)" &
                                    " If Not Exists (Select 1 From TypeGroups Where TGCode = 1) Insert Into TypeGroups (TGCode, TGName) Values (1, N'نقدي')" &
                                    " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)")
                End Sub)
@@ -34,26 +34,57 @@ Public Class ZenriRiaJobsTests
         MainTests.FromRibbon("پخش", Button, Sub(F) Check(CType(F, T)))
     End Sub
 
+    ' Clicks the form's button or menu item Name.
+    Private Shared Sub Click(ByVal F As Form, ByVal Name As String)
+        Members.Field(F, Name).PerformClick()
+    End Sub
+
+    ' The buttons a dialog builds in code, by their text.
+    Private Shared Function Btn(ByVal C As Control, ByVal Text As String) As Button
+        Return If(TypeOf C Is Button AndAlso C.Text = Text, CType(C, Button), C.Controls.Cast(Of Control).Select(Function(X) Btn(X, Text)).FirstOrDefault(Function(B) B IsNot Nothing))
+    End Function
+
+    ' The code Id ticked and taken in the lookup (FrmShowDataSelector) that button B opens.
+    Private Shared Sub Pick(ByVal B As Button, ByVal Id As String)
+        Dialogs.Answering(Of ZenriRia.UC.FrmShowDataSelector)(Sub() B.PerformClick(),
+            Sub(D)
+                Dim G = CType(Members.Field(D, "gridEX1"), Janus.Windows.GridEX.GridEX)
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("ID").Value).Trim = Id)
+                G.CurrentRow.Cells(0).Value = True
+                Click(D, "uiButton1")
+            End Sub)
+    End Sub
+
+    ' A new order of 9401 at centre 1 with its lines (good, quantity, fee) entered in the sales manager; the messages it gave.
+    Private Shared Function NewOrder(ByVal M As FrmSalesManager, ParamArray Lines()() As Object) As List(Of String)
+        Dim Msgs As List(Of String) = Nothing
+        Dialogs.Answering(Of FrmOrderEntry)(Sub() Click(M, "radMenuItem2"),
+                                            Sub(E)
+                                                E.DSID = "1" : E.Customer = "9401" : E.VisitorID = "9402"
+                                                Dim T = CType(Members.Field(E, "dtprodpro"), DataTable)
+                                                For Each L In Lines
+                                                    T.Rows.Add(L)
+                                                Next
+                                                Msgs = Dialogs.Answering(Sub() Click(E, "btnOk"))
+                                                E.Close()
+                                            End Sub)
+        Return Msgs
+    End Function
+
     ' An order of 9401 with 3 x Z9401 and 2 x Z9402 entered, approved and invoiced in the sales manager; returns the invoice's FactNo.
     Private Shared Function Invoiced() As Integer
         Screen(Of FrmSalesManager)("مديريت فروش",
             Sub(M)
-                Dialogs.Answering(Of FrmOrderEntry)(Sub() Members.Invoke(M, "radMenuItem2_Click", Nothing, EventArgs.Empty),
-                                                    Sub(E)
-                                                        E.DSID = "1" : E.Customer = "9401" : E.VisitorID = "9402"
-                                                        Dim Lines = CType(Members.Field(E, "dtprodpro"), DataTable)
-                                                        Lines.Rows.Add("Z9401", 3D, 1000D) : Lines.Rows.Add("Z9402", 2D, 2000D)
-                                                        Dialogs.Answering(Sub() Members.Invoke(E, "btnOk_Click", Nothing, EventArgs.Empty))
-                                                    End Sub)
+                NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})
                 Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
-                Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem1_Click", Nothing, EventArgs.Empty))
+                Dialogs.Answering(Sub() Click(M, "radMenuItem1"))
                 G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
-                Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem7_Click", Nothing, EventArgs.Empty))
+                Dialogs.Answering(Sub() Click(M, "radMenuItem7"))
                 Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
-                Dialogs.Answering(Sub() Members.Invoke(M, "radMenuRetMain_Click", Nothing, EventArgs.Empty))
+                Dialogs.Answering(Sub() Click(M, "radMenuRetMain"))
                 Ok.Row = Enumerable.Range(0, Ok.RowCount).Single(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Ok.CurrentRow.Cells(1).Value = True
-                Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem13_Click", Nothing, EventArgs.Empty))
+                Dialogs.Answering(Sub() Click(M, "radMenuItem13"))
             End Sub)
         Return CInt(Rows("Select FactNo From Fact Where TypeNo = 12 And DetailCode1 = 9401")(0))
     End Function
@@ -84,5 +115,29 @@ Public Class ZenriRiaJobsTests
                 V.Close()
                 Assert.Equal({"Z9401 3", "Z9402 2"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Format("{0} {1}", R("GoodCode"), R("Amount"))).ToArray)
             End Sub)
+    End Sub
+
+    ' A ban (مدیریت ممنوع الفروش کالا, new): Z9401 banned to centre 1 from today; an order of it there is refused, one of Z9402 alone is saved.
+    <Fact>
+    Public Sub BannedGoodIsRefusedOnAnOrder()
+        Parties()
+        Screen(Of FrmProhibitGoodSaleHeader)("مدیریت ممنوع الفروش کالا",
+            Sub(H)
+                Dialogs.Answering(Of FrmProhibitGoodSaleEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(D)
+                        CType(Members.Field(D, "cmbPGroup"), ComboBox).SelectedValue = 3
+                        Pick(Btn(D, "انتخاب مشمولین"), "1")
+                        Pick(Btn(D, "انتخاب کالا"), "Z9401")
+                        Btn(D, "ثبت").PerformClick()
+                    End Sub)
+            End Sub)
+        Assert.Equal({"Z9401 1 3 1"}, Rows("Select GoodCode, LTrim(RTrim(PCode)), PGroupID, StatusID From S_ProhibitGoodSale Where GoodCode Like N'Z94%'"))
+        Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                Assert.Contains(NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D}), Function(T) T.Contains("ممنوع الفروش"))
+                Assert.Empty(Rows("Select 1 From GRDBHeader Where DetailCode1 = 9401"))
+                NewOrder(M, {"Z9402", 2D, 2000D})
+            End Sub)
+        Assert.Equal({"Z9402 2"}, Rows("Select b.GoodCode, b.Amount From GRDBHeader h Join GoodRDBase b On b.TypeNo = h.TypeNo And b.FinancYear = h.FinancYear And b.RDBaseNo = h.RDBaseNo Where h.DetailCode1 = 9401"))
     End Sub
 End Class

@@ -75,7 +75,8 @@ WHERE g.CatCode = 11 AND (@Supplier IS NULL OR t2.Capacity = @Supplier) ORDER BY
 
 namespace ZenriRia.DistributionSystem.Sales
 {
-    // A ban on selling (S_ProhibitGoodSale) or taking back (S_ProhibitGoodRet) goods for centres, visitors, customers or customer groups in a date range.
+    // A ban on selling (S_ProhibitGoodSale) or taking back (S_ProhibitGoodRet) goods for centres, visitors, customers or customer groups in a date range
+    // (PGroupDesc: the name picked, which the lists show for a customer group).
     public class FrmProhibitGoodSaleEntry : Form
     {
         readonly ComboBox cmbPGroup = new ComboBox { DropDownStyle = ComboBoxStyle.DropDownList, Width = 160 };
@@ -139,10 +140,10 @@ namespace ZenriRia.DistributionSystem.Sales
             {
                 foreach (DataRow p in dtPCode.Rows)
                     foreach (DataRow g in dtGood.Rows)
-                        Utility.ExecuteNonQueryWithTrans(cn, CommandType.Text, "INSERT INTO dbo." + Table + @" (GoodCode, StartDate, EndDate, StatusID, UserLog, DateLog, TimeLog, PCode, PGroupID, Description)
-VALUES (@GoodCode, @StartDate, @EndDate, 1, @UserLog, dbo.SDate(GETDATE()), CONVERT(varchar(8), GETDATE(), 108), @PCode, @PGroupID, @Description)", tr,
+                        Utility.ExecuteNonQueryWithTrans(cn, CommandType.Text, "INSERT INTO dbo." + Table + @" (GoodCode, StartDate, EndDate, StatusID, UserLog, DateLog, TimeLog, PCode, PGroupID, PGroupDesc, Description)
+VALUES (@GoodCode, @StartDate, @EndDate, 1, @UserLog, dbo.SDate(GETDATE()), CONVERT(varchar(8), GETDATE(), 108), @PCode, @PGroupID, @PGroupDesc, @Description)", tr,
                             new SqlParameter("@GoodCode", g["ID"]), new SqlParameter("@StartDate", startdate.TextDate), new SqlParameter("@EndDate", enddate.TextDate),
-                            new SqlParameter("@UserLog", Pub1.MyUserCode), new SqlParameter("@PCode", p["ID"]), new SqlParameter("@PGroupID", p["PGroupID"]), new SqlParameter("@Description", txtDesc.Text));
+                            new SqlParameter("@UserLog", Pub1.MyUserCode), new SqlParameter("@PCode", p["ID"]), new SqlParameter("@PGroupID", p["PGroupID"]), new SqlParameter("@PGroupDesc", p["Value"]), new SqlParameter("@Description", txtDesc.Text));
                 tr.Commit();
             }
             Close();
