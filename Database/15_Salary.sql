@@ -412,8 +412,9 @@ INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
 INSERT INTO P_InsurType (InsurType, InsurDesc, EmpIns, BossIns, IdelIns, InsInCome) VALUES (0, N'تامين اجتماعي', 7, 20, 3, 0)
-INSERT INTO P_InsurBranch (BranchCode, BranchDesc, InsurType) VALUES (1, N'شعبه مركزي', 0)
-INSERT INTO P_TaxBranch (BranchCode, BranchDesc, TaxType) VALUES (1, N'حوزه مركزي', 0)
+-- The branches the personnel file offers first, with every field the branch screens read (accounts not yet chosen).
+INSERT INTO P_InsurBranch (BranchCode, BranchDesc, InsurType, astacccode, DetailAccCode, WorkCode, WorkDesc, WorkAdr) VALUES (1, N'شعبه مركزي', 0, 0, 0, N'', N'', N'')
+INSERT INTO P_TaxBranch (BranchCode, BranchDesc, TaxType, astacccode, DetailAccCode) VALUES (1, N'حوزه مركزي', 0, 0, 0)
 INSERT INTO A_DetailClass (ClassCode, ClassDesc, ClassType) VALUES (3, N'كاركنان', 3)
 GO
 INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 801, N'مشخصات پرسنل')

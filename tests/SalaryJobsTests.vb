@@ -357,6 +357,7 @@ Public Class SalaryJobsTests
         SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31201, N'بيمه و ماليات پرداختني', 312 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31201) " &
+                        "Update A_AstAccIdent Set AccCondition = 1 Where AstAccCode In (81101, 31101, 31201) " &
                         "Update p_DSalaryAcc1 Set Ast = 81101 Where FName In (N'Gift3', N'CostAmount', N'RVacPrice') Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax' Update p_DSalaryAcc2 Set Ast = 31101 Where FName = N'NetPay'")
     End Sub
 
@@ -559,5 +560,33 @@ Public Class SalaryJobsTests
                                                      Click(F, "m_Return")
                                                  End Sub, True)
         Assert.Equal({" 0 0"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
+    End Sub
+
+    ' Insurance branches: a branch added through the branch dialog (which opens on the current branch's fields) with its account, the
+    ' description cleared first being refused; then deleted.
+    <Fact>
+    Public Sub InsuranceBranchIsAddedAndDeleted()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_InsurBranch Where BranchCode = 9971")
+        Dim Tries = 0
+        Dim Texts As New List(Of String)
+        Texts.AddRange(OnScreen("حقوق و دستمزد", "شعب بيمه", Sub(F) Texts.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "cmdIns"), Sub(D)
+                                                                                                                 Enter(D, "BranchCode", "9971")
+                                                                                                                 Box(D, "AstAcccode").Text = "31201"
+                                                                                                                 Box(D, "BranchDesc").Text = ""
+                                                                                                                 If Tries = 0 Then Click(D, "cmdOk")
+                                                                                                                 Tries += 1
+                                                                                                                 Box(D, "BranchDesc").Text = "شعبه شمال"
+                                                                                                                 Click(D, "cmdOk")
+                                                                                                                 If D.Visible Then D.Close()
+                                                                                                             End Sub))))
+        Assert.Equal({"شرح شعبه وارد نشده"}, Texts.ToArray)
+        Assert.Equal({"شعبه شمال 31201"}, Lines("Select BranchDesc, astacccode From P_InsurBranch Where BranchCode = 9971"))
+        OnScreen("حقوق و دستمزد", "شعب بيمه", Sub(F)
+                                                Dim G = CType(Box(F, "BranchGrid"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                G.Row = Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Single(Function(I) CStr(G.get_TextMatrix(I, 2)) = "9971")
+                                                Click(F, "cmdDel")
+                                            End Sub, True)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_InsurBranch Where BranchCode = 9971")))
     End Sub
 End Class

@@ -45,7 +45,8 @@ Friend Class frmBranches
                 UserAcR = UserAccess.AccessRight(MyUserCode, objConnect.SystemCode, 833)
             End If
 
-            DtcBranchSource.Sort = "[BranchCode]"
+            ' Without brackets: Mono's BindingSource takes the sort column's plain name only.
+            DtcBranchSource.Sort = "BranchCode"
             ' With no rows, delete and modify stay disabled until an insert.
             If DtcBranchSource.Count > 0 Then
                 ' The cursor ends on the first row, so Current points at the first branch by code.
