@@ -7,7 +7,7 @@ Public Class SalaryJobsTests
         Ui.Run(Sub() TestDb.LoggedIn())
     End Sub
 
-    ' Opens the screen of the ribbon button, hands it to Act (closing each message box, or with YesToAll answering its first button; their
+    ' Opens the screen of the ribbon button and hands it to Act, closing each message box (or with YesToAll answering its first button; their
     ' texts come back), then closes frmMain.
     Friend Shared Function OnScreen(ByVal Tab As String, ByVal Button As String, ByVal Act As Action(Of Form), Optional ByVal YesToAll As Boolean = False) As List(Of String)
         Dim Texts As New List(Of String)
@@ -17,7 +17,7 @@ Public Class SalaryJobsTests
                        Dialogs.Answering(Sub() M.Show())
                        Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
-                       Texts.AddRange(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Texts.AddRange(If(YesToAll, Yes(Sub() Btn.PerformClick()), Dialogs.Answering(Sub() Btn.PerformClick())))
                        If M.MdiChildren.Length <> 1 Then Throw New Exception(Button & ": " & String.Join(" | ", Texts))
                        Dim F As Form = M.MdiChildren.Single
                        Dim Acting As Action = Sub()
@@ -588,5 +588,47 @@ Public Class SalaryJobsTests
                                                 Click(F, "cmdDel")
                                             End Sub, True)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_InsurBranch Where BranchCode = 9971")))
+    End Sub
+
+    ' The tax table of the payroll year: two brackets typed (each row's lower limit and the tax below it follow from the row above), saved
+    ' into the government table the screen edits while no setting chooses the private one.
+    <Fact>
+    Public Sub TaxTableSavesTheBracketsTyped()
+        SQLLib.ExecuteX("Delete From P_TaxTableGover Where Yeeaar = 1405")
+        OnScreen("حقوق و دستمزد", "جدول ماليات", Sub(F)
+                                                   Dim G = CType(Box(F, "vsfList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                   If G.Rows = 1 Then G.Rows = 2
+                                                   TypeCell(G, 1, 4, "0")
+                                                   TypeCell(G, 1, 3, "50000000")
+                                                   TypeCell(G, 2, 4, "10")
+                                                   TypeCell(G, 2, 3, "1000000000")
+                                                   Click(F, "Command1")
+                                               End Sub)
+        Assert.Equal({"0 50000000 0 0", "50000000 1000000000 10 0"}, Lines("Select LowLimit, UpLimit, TaxPercent, TaxLow From P_TaxTableGover Where Yeeaar = 1405 Order By LowLimit"))
+    End Sub
+
+    ' The insurance table of a year without one: the screen offers the insurance types' defaults (answered yes) and saves them for the year.
+    <Fact>
+    Public Sub InsuranceTableTakesTheDefaultsForTheYear()
+        SQLLib.ExecuteX("Delete From P_InsurTable Where Yeeaar = 1405")
+        Dim Texts = OnScreen("حقوق و دستمزد", "جدول بيمه", Sub(F) Click(F, "Command1"), True)
+        Assert.Contains(" عمليات ثبت انجام شد.", Texts)
+        Assert.Equal({"0 7 20 3"}, Lines("Select InsurType, EmpIns, BossIns, IdelIns From P_InsurTable Where Yeeaar = 1405"))
+    End Sub
+
+    ' The payroll constants: the overtime coefficient and motto changed and saved; the payroll year read by the other screens follows the screen.
+    <Fact>
+    Public Sub ConstantsAreSaved()
+        Try
+            OnScreen("حقوق و دستمزد", "مقادير ثابت", Sub(F)
+                                                       Box(F, "CoeOver").Text = "1.5"
+                                                       Box(F, "motto").Text = "كار و تلاش"
+                                                       Click(F, "m_save")
+                                                   End Sub)
+            Assert.Equal({"1405 1.5 كار و تلاش"}, Lines("Select CYear, CoeOver, Motto From P_Constant"))
+            Assert.Equal("1405", Pub1.CurYear)
+        Finally
+            SQLLib.ExecuteX("Update P_Constant Set CoeOver = 1.4")
+        End Try
     End Sub
 End Class
