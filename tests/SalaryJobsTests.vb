@@ -631,4 +631,23 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Update P_Constant Set CoeOver = 1.4")
         End Try
     End Sub
+
+    ' A non-continuous earning paid apart, entered for one employee and month; entered again it replaces the amount.
+    <Fact>
+    Public Sub NonContinuousItemIsEnteredForAnEmployee()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8")
+        For Each Amount In {"5000000", "6000000"}
+            Dim Texts = OnScreen("حقوق و دستمزد", "مزاياي غيرمستمر", Sub(F)
+                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 7
+                                                                     CType(Box(F, "_pdtype_1"), RadioButton).Checked = True
+                                                                     CType(Box(F, "PayDef"), ComboBox).SelectedValue = 2
+                                                                     Enter(F, "pcode", "9951")
+                                                                     Box(F, "Amount").Text = Amount
+                                                                     Click(F, "m_save")
+                                                                 End Sub)
+            Assert.Equal({"ثبت انجام شد"}, Texts.ToArray)
+        Next
+        Assert.Equal({"9951 1 2 6000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8"))
+    End Sub
 End Class
