@@ -262,7 +262,7 @@ Public Class SalaryJobsTests
     Public Sub FinalOrderIsSavedForTheEmployee()
         OrderBases(9954)
         Dim Texts = OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
-                                                          Enter(F, "Pcode", "9958")
+                                                          Enter(F, "Pcode", "9950")
                                                           TypeOrder(F, "9954")
                                                       End Sub)
         Assert.Equal({"كد پرسنلي معتبر وارد كنيد"}, Texts.ToArray)
@@ -649,5 +649,38 @@ Public Class SalaryJobsTests
             Assert.Equal({"ثبت انجام شد"}, Texts.ToArray)
         Next
         Assert.Equal({"9951 1 2 6000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8"))
+    End Sub
+
+    ' Lists the orders of the person on the Personel order screen (codes typed, the second left), ticks them and confirms.
+    Private Shared Function TickAndConfirm(ByVal Button As String, ByVal Pcode As String, ByVal Leave As Boolean) As List(Of String)
+        Return OnScreen("پرسنلي", Button, Sub(F)
+                                              Box(F, If(Leave, "pcode1", "Pcode1")).Text = Pcode
+                                              Box(F, "Pcode2").Text = Pcode
+                                              If Leave Then Members.Invoke(Box(F, "Pcode2"), "OnLeave", EventArgs.Empty) Else Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                              Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                              Assert.Equal(2, G.Rows)
+                                              G.SetCellCheck(1, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                              Click(F, "CmdOk")
+                                          End Sub, True)
+    End Function
+
+    ' A draft order typed on the draft screen is deleted on the draft deletion screen.
+    <Fact>
+    Public Sub DraftOrderIsDeleted()
+        OrderBases(9957)
+        OnScreen("حقوق و دستمزد", "حكم پيش نويس", Sub(F) TypeOrder(F, "9957"))
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9957")))
+        Assert.Contains("آيا احكام پيش نويسي را كه انتخاب كرده ايد حذف شوند ؟", TickAndConfirm("حذف احكام پيش نويس", "9957", False))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9957")))
+    End Sub
+
+    ' A final order no payroll has used is deleted on the extra orders screen.
+    <Fact>
+    Public Sub UnusedFinalOrderIsDeleted()
+        OrderBases(9958)
+        OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F) TypeOrder(F, "9958"))
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode = 9958")))
+        Assert.Contains("حذف انجام شد", TickAndConfirm("حذف احكام حقوقي اضافي", "9958", True))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode = 9958")))
     End Sub
 End Class
