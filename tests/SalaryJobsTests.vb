@@ -683,4 +683,34 @@ Public Class SalaryJobsTests
         Assert.Contains("حذف انجام شد", TickAndConfirm("حذف احكام حقوقي اضافي", "9958", True))
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode = 9958")))
     End Sub
+
+    ' Job definitions (Personel): a job added with its experience and group is saved as a job of the base lists.
+    <Fact>
+    Public Sub JobDefinitionIsAdded()
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 4 And BaseCode = 9981")
+        OnScreen("پرسنلي", "فرم شناسايي مشاغل", Sub(F)
+                                                   Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                   Click(F, "_Command1_3")
+                                                   TypeCell(G, G.Rows - 1, 0, "9981")
+                                                   TypeCell(G, G.Rows - 1, 1, "انباردار")
+                                                   TypeCell(G, G.Rows - 1, 4, "2")
+                                                   TypeCell(G, G.Rows - 1, 5, "5")
+                                                   Click(F, "_Command1_1")
+                                               End Sub)
+        Assert.Equal({"انباردار 2 5"}, Lines("Select BaseDesc, Expyear, Groupcode From P_Base Where BaseType = 4 And BaseCode = 9981"))
+    End Sub
+
+    ' The order review lists the active staff; clicking one shows his final orders with the fixed pay.
+    <Fact>
+    Public Sub OrderReviewShowsTheEmployeesOrders()
+        TwoEmployees()
+        OnScreen("پرسنلي", "فرم مرور احكام كارگزيني", Sub(F)
+                                                         Dim H = CType(Box(F, "fgListH"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                         Dim G = CType(Box(F, "Fglist"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                         H.Row = Enumerable.Range(1, H.Rows - 1).Single(Function(I) H.get_TextMatrix(I, 1) = "9951")
+                                                         Members.Invoke(H, "OnClick", EventArgs.Empty)
+                                                         Assert.Equal("رضايي", H.get_TextMatrix(H.Row, 2))
+                                                         Assert.Equal(100000000, Val(G.get_TextMatrix(1, 9)))
+                                                     End Sub)
+    End Sub
 End Class
