@@ -7,7 +7,7 @@ Public Class SalaryJobsTests
         Ui.Run(Sub() TestDb.LoggedIn())
     End Sub
 
-    ' Opens the screen of the ribbon button, hands it to Act (closing each message box, or with YesToAll answering its first button; their
+    ' Opens the screen of the ribbon button and hands it to Act, closing each message box (or with YesToAll answering its first button; their
     ' texts come back), then closes frmMain.
     Friend Shared Function OnScreen(ByVal Tab As String, ByVal Button As String, ByVal Act As Action(Of Form), Optional ByVal YesToAll As Boolean = False) As List(Of String)
         Dim Texts As New List(Of String)
@@ -17,7 +17,7 @@ Public Class SalaryJobsTests
                        Dialogs.Answering(Sub() M.Show())
                        Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
-                       Texts.AddRange(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Texts.AddRange(If(YesToAll, Yes(Sub() Btn.PerformClick()), Dialogs.Answering(Sub() Btn.PerformClick())))
                        If M.MdiChildren.Length <> 1 Then Throw New Exception(Button & ": " & String.Join(" | ", Texts))
                        Dim F As Form = M.MdiChildren.Single
                        Dim Acting As Action = Sub()
@@ -262,7 +262,7 @@ Public Class SalaryJobsTests
     Public Sub FinalOrderIsSavedForTheEmployee()
         OrderBases(9954)
         Dim Texts = OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
-                                                          Enter(F, "Pcode", "9958")
+                                                          Enter(F, "Pcode", "9950")
                                                           TypeOrder(F, "9954")
                                                       End Sub)
         Assert.Equal({"كد پرسنلي معتبر وارد كنيد"}, Texts.ToArray)
@@ -357,6 +357,7 @@ Public Class SalaryJobsTests
         SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31201, N'بيمه و ماليات پرداختني', 312 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31201) " &
+                        "Update A_AstAccIdent Set AccCondition = 1 Where AstAccCode In (81101, 31101, 31201) " &
                         "Update p_DSalaryAcc1 Set Ast = 81101 Where FName In (N'Gift3', N'CostAmount', N'RVacPrice') Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax' Update p_DSalaryAcc2 Set Ast = 31101 Where FName = N'NetPay'")
     End Sub
 
@@ -559,5 +560,157 @@ Public Class SalaryJobsTests
                                                      Click(F, "m_Return")
                                                  End Sub, True)
         Assert.Equal({" 0 0"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
+    End Sub
+
+    ' Insurance branches: a branch added through the branch dialog (which opens on the current branch's fields) with its account, the
+    ' description cleared first being refused; then deleted.
+    <Fact>
+    Public Sub InsuranceBranchIsAddedAndDeleted()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_InsurBranch Where BranchCode = 9971")
+        Dim Tries = 0
+        Dim Texts As New List(Of String)
+        Texts.AddRange(OnScreen("حقوق و دستمزد", "شعب بيمه", Sub(F) Texts.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "cmdIns"), Sub(D)
+                                                                                                                 Enter(D, "BranchCode", "9971")
+                                                                                                                 Box(D, "AstAcccode").Text = "31201"
+                                                                                                                 Box(D, "BranchDesc").Text = ""
+                                                                                                                 If Tries = 0 Then Click(D, "cmdOk")
+                                                                                                                 Tries += 1
+                                                                                                                 Box(D, "BranchDesc").Text = "شعبه شمال"
+                                                                                                                 Click(D, "cmdOk")
+                                                                                                                 If D.Visible Then D.Close()
+                                                                                                             End Sub))))
+        Assert.Equal({"شرح شعبه وارد نشده"}, Texts.ToArray)
+        Assert.Equal({"شعبه شمال 31201"}, Lines("Select BranchDesc, astacccode From P_InsurBranch Where BranchCode = 9971"))
+        OnScreen("حقوق و دستمزد", "شعب بيمه", Sub(F)
+                                                Dim G = CType(Box(F, "BranchGrid"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                G.Row = Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Single(Function(I) CStr(G.get_TextMatrix(I, 2)) = "9971")
+                                                Click(F, "cmdDel")
+                                            End Sub, True)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_InsurBranch Where BranchCode = 9971")))
+    End Sub
+
+    ' The tax table of the payroll year: two brackets typed (each row's lower limit and the tax below it follow from the row above), saved
+    ' into the government table the screen edits while no setting chooses the private one.
+    <Fact>
+    Public Sub TaxTableSavesTheBracketsTyped()
+        SQLLib.ExecuteX("Delete From P_TaxTableGover Where Yeeaar = 1405")
+        OnScreen("حقوق و دستمزد", "جدول ماليات", Sub(F)
+                                                   Dim G = CType(Box(F, "vsfList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                   If G.Rows = 1 Then G.Rows = 2
+                                                   TypeCell(G, 1, 4, "0")
+                                                   TypeCell(G, 1, 3, "50000000")
+                                                   TypeCell(G, 2, 4, "10")
+                                                   TypeCell(G, 2, 3, "1000000000")
+                                                   Click(F, "Command1")
+                                               End Sub)
+        Assert.Equal({"0 50000000 0 0", "50000000 1000000000 10 0"}, Lines("Select LowLimit, UpLimit, TaxPercent, TaxLow From P_TaxTableGover Where Yeeaar = 1405 Order By LowLimit"))
+    End Sub
+
+    ' The insurance table of a year without one: the screen offers the insurance types' defaults (answered yes) and saves them for the year.
+    <Fact>
+    Public Sub InsuranceTableTakesTheDefaultsForTheYear()
+        SQLLib.ExecuteX("Delete From P_InsurTable Where Yeeaar = 1405")
+        Dim Texts = OnScreen("حقوق و دستمزد", "جدول بيمه", Sub(F) Click(F, "Command1"), True)
+        Assert.Contains(" عمليات ثبت انجام شد.", Texts)
+        Assert.Equal({"0 7 20 3"}, Lines("Select InsurType, EmpIns, BossIns, IdelIns From P_InsurTable Where Yeeaar = 1405"))
+    End Sub
+
+    ' The payroll constants: the overtime coefficient and motto changed and saved; the payroll year read by the other screens follows the screen.
+    <Fact>
+    Public Sub ConstantsAreSaved()
+        Try
+            OnScreen("حقوق و دستمزد", "مقادير ثابت", Sub(F)
+                                                       Box(F, "CoeOver").Text = "1.5"
+                                                       Box(F, "motto").Text = "كار و تلاش"
+                                                       Click(F, "m_save")
+                                                   End Sub)
+            Assert.Equal({"1405 1.5 كار و تلاش"}, Lines("Select CYear, CoeOver, Motto From P_Constant"))
+            Assert.Equal("1405", Pub1.CurYear)
+        Finally
+            SQLLib.ExecuteX("Update P_Constant Set CoeOver = 1.4")
+        End Try
+    End Sub
+
+    ' A non-continuous earning paid apart, entered for one employee and month; entered again it replaces the amount.
+    <Fact>
+    Public Sub NonContinuousItemIsEnteredForAnEmployee()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8")
+        For Each Amount In {"5000000", "6000000"}
+            Dim Texts = OnScreen("حقوق و دستمزد", "مزاياي غيرمستمر", Sub(F)
+                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 7
+                                                                     CType(Box(F, "_pdtype_1"), RadioButton).Checked = True
+                                                                     CType(Box(F, "PayDef"), ComboBox).SelectedValue = 2
+                                                                     Enter(F, "pcode", "9951")
+                                                                     Box(F, "Amount").Text = Amount
+                                                                     Click(F, "m_save")
+                                                                 End Sub)
+            Assert.Equal({"ثبت انجام شد"}, Texts.ToArray)
+        Next
+        Assert.Equal({"9951 1 2 6000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8"))
+    End Sub
+
+    ' Lists the orders of the person on the Personel order screen (codes typed, the second left), ticks them and confirms.
+    Private Shared Function TickAndConfirm(ByVal Button As String, ByVal Pcode As String, ByVal Leave As Boolean) As List(Of String)
+        Return OnScreen("پرسنلي", Button, Sub(F)
+                                              Box(F, If(Leave, "pcode1", "Pcode1")).Text = Pcode
+                                              Box(F, "Pcode2").Text = Pcode
+                                              If Leave Then Members.Invoke(Box(F, "Pcode2"), "OnLeave", EventArgs.Empty) Else Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                              Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                              Assert.Equal(2, G.Rows)
+                                              G.SetCellCheck(1, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                              Click(F, "CmdOk")
+                                          End Sub, True)
+    End Function
+
+    ' A draft order typed on the draft screen is deleted on the draft deletion screen.
+    <Fact>
+    Public Sub DraftOrderIsDeleted()
+        OrderBases(9957)
+        OnScreen("حقوق و دستمزد", "حكم پيش نويس", Sub(F) TypeOrder(F, "9957"))
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9957")))
+        Assert.Contains("آيا احكام پيش نويسي را كه انتخاب كرده ايد حذف شوند ؟", TickAndConfirm("حذف احكام پيش نويس", "9957", False))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode = 9957")))
+    End Sub
+
+    ' A final order no payroll has used is deleted on the extra orders screen.
+    <Fact>
+    Public Sub UnusedFinalOrderIsDeleted()
+        OrderBases(9958)
+        OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F) TypeOrder(F, "9958"))
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode = 9958")))
+        Assert.Contains("حذف انجام شد", TickAndConfirm("حذف احكام حقوقي اضافي", "9958", True))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode = 9958")))
+    End Sub
+
+    ' Job definitions (Personel): a job added with its experience and group is saved as a job of the base lists.
+    <Fact>
+    Public Sub JobDefinitionIsAdded()
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 4 And BaseCode = 9981")
+        OnScreen("پرسنلي", "فرم شناسايي مشاغل", Sub(F)
+                                                   Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                   Click(F, "_Command1_3")
+                                                   TypeCell(G, G.Rows - 1, 0, "9981")
+                                                   TypeCell(G, G.Rows - 1, 1, "انباردار")
+                                                   TypeCell(G, G.Rows - 1, 4, "2")
+                                                   TypeCell(G, G.Rows - 1, 5, "5")
+                                                   Click(F, "_Command1_1")
+                                               End Sub)
+        Assert.Equal({"انباردار 2 5"}, Lines("Select BaseDesc, Expyear, Groupcode From P_Base Where BaseType = 4 And BaseCode = 9981"))
+    End Sub
+
+    ' The order review lists the active staff; clicking one shows his final orders with the fixed pay.
+    <Fact>
+    Public Sub OrderReviewShowsTheEmployeesOrders()
+        TwoEmployees()
+        OnScreen("پرسنلي", "فرم مرور احكام كارگزيني", Sub(F)
+                                                         Dim H = CType(Box(F, "fgListH"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                         Dim G = CType(Box(F, "Fglist"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                         H.Row = Enumerable.Range(1, H.Rows - 1).Single(Function(I) H.get_TextMatrix(I, 1) = "9951")
+                                                         Members.Invoke(H, "OnClick", EventArgs.Empty)
+                                                         Assert.Equal("رضايي", H.get_TextMatrix(H.Row, 2))
+                                                         Assert.Equal(100000000, Val(G.get_TextMatrix(1, 9)))
+                                                     End Sub)
     End Sub
 End Class
