@@ -333,3 +333,32 @@ CREATE PROCEDURE A_BalTot2 @FinancYear nvarchar(4), @FDate int, @TDate int
 AS
 EXEC A_BalTot @FinancYear, @FDate, @TDate
 GO
+-- Visitors' commission rules (frmVisPorsant lists them by SopType; the commission function applies them).
+CREATE TABLE B_BuzPardakhteVisSop (
+    SopType smallint NOT NULL PRIMARY KEY,
+    SopName nvarchar(100) NULL,
+    SopTypeName nvarchar(100) NULL,
+    SopAmount float NULL,
+    SopAmountType smallint NULL,
+    SopMaxAmount float NULL,
+    SopMinAmount float NULL
+)
+GO
+-- Visitors' commission of a year and base number as frmVisPorsant saves it (one row per visitor); TempDocNo is its accounting voucher.
+CREATE TABLE B_BuzPardakhteVis (
+    FinancYear nvarchar(4) NOT NULL, RDBaseNo int NOT NULL, GType nvarchar(50) NULL, PCode int NULL, InvCode int NULL, DepId int NULL,
+    AVPrice float NULL, GoalSalePrice float NULL, SaleAAmount float NULL, SalePrice float NULL, GoalSaleCare float NULL, PSalePrice float NULL,
+    GoalRecPrice float NULL, RecAAmount float NULL, RPrice float NULL, PRecPrice float NULL, PaPrice float NULL,
+    CustNumer float NULL, CustCareNumber float NULL, CustAAmount float NULL, PCustCarePrice float NULL, CustIncCount float NULL, CustIncPrice float NULL,
+    GoodNumer float NULL, GoodCareNumber float NULL, GoodAAmount float NULL, PGoodCarePrice float NULL, GoodIncCount float NULL, GoodIncPrice float NULL,
+    NimAAmount float NULL, NimPrice float NULL, PNimPrice float NULL, TkAAmount float NULL, TkPrice float NULL, PTkPrice float NULL,
+    TJAAmount float NULL, TJPrice float NULL, PTJPrice float NULL, WAAmount float NULL, WSPrice float NULL, PWSPrice float NULL,
+    RetSaleAAmount float NULL, RetSalePrice float NULL, PRetSalePrice float NULL, TakidPrice float NULL, TakidAAmount float NULL, PTakidPrice float NULL, VjPrice float NULL,
+    AlPrice float NULL, PSumPrice float NULL, PTotalPrice float NULL, Description nvarchar(500) NULL, TempDocNo int NULL
+)
+GO
+-- Customers' details with their detail class (frmCompanyLimit offers the values already kept for a class).
+CREATE VIEW A_vwFillSpec
+AS
+SELECT C.*, A.DetailClass FROM CompanyPersonIdent C JOIN A_DetailAccIdent A ON A.DetailAccCode = C.CompanyCode
+GO

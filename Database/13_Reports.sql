@@ -237,7 +237,9 @@ IF OBJECT_ID('A_AstAccIdent') IS NULL
 CREATE TABLE A_AstAccIdent (AstAccCode int NOT NULL PRIMARY KEY, AstAccDesc nvarchar(200) NOT NULL, TotalAccCode int NULL)
 GO
 IF OBJECT_ID('A_DetailClass') IS NULL
-CREATE TABLE A_DetailClass (ClassCode int NOT NULL PRIMARY KEY, ClassDesc nvarchar(200) NOT NULL, ClassType smallint NULL)
+CREATE TABLE A_DetailClass (ClassCode int NOT NULL PRIMARY KEY, ClassDesc nvarchar(200) NOT NULL, ClassType smallint NULL,
+    -- captions of a class's own fields (006 frmCompanyLimit reads them as text; empty: the field is unlabelled)
+    SpecDesc1 nvarchar(50) NOT NULL DEFAULT '', SpecDesc2 nvarchar(50) NOT NULL DEFAULT '', SpecDesc3 nvarchar(50) NOT NULL DEFAULT '', SpecDesc4 nvarchar(50) NOT NULL DEFAULT '', SpecDesc5 nvarchar(50) NOT NULL DEFAULT '', SpecDesc6 nvarchar(50) NOT NULL DEFAULT '', SpecDesc7 nvarchar(50) NOT NULL DEFAULT '', SpecDesc8 nvarchar(50) NOT NULL DEFAULT '', SpecDesc9 nvarchar(50) NOT NULL DEFAULT '', SpecDesc10 nvarchar(50) NOT NULL DEFAULT '', SpecDesc11 nvarchar(50) NOT NULL DEFAULT '', SpecDesc12 nvarchar(50) NOT NULL DEFAULT '', SpecDesc13 nvarchar(50) NOT NULL DEFAULT '', SpecDesc14 nvarchar(50) NOT NULL DEFAULT '', SpecDesc15 nvarchar(50) NOT NULL DEFAULT '', SpecDesc16 nvarchar(50) NOT NULL DEFAULT '', SpecDesc17 nvarchar(50) NOT NULL DEFAULT '', SpecDesc18 nvarchar(50) NOT NULL DEFAULT '', SpecDesc19 nvarchar(50) NOT NULL DEFAULT '')
 GO
 IF OBJECT_ID('GoodCategory') IS NULL
 CREATE TABLE GoodCategory (CatCode int NOT NULL PRIMARY KEY, CatName nvarchar(200) NOT NULL, CatType smallint NULL,

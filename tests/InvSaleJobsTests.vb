@@ -14,6 +14,25 @@ Public Class InvSaleJobsTests
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
     End Function
 
+    ' As MainTests.FromRibbon, for a screen that speaks as it opens: returns what its opening showed.
+    Private Shared Function Opened(ByVal Tab As String, ByVal Button As String, ByVal Check As Action(Of Form)) As List(Of String)
+        Dim Shown As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
+                       Shown = Dialogs.Answering(Sub() Btn.PerformClick())
+                       Check(M.MdiChildren.Single)
+                   Finally
+                       Dialogs.Answering(Sub() M.Close())
+                   End Try
+               End Sub)
+        Return Shown
+    End Function
+
     ' A sales request (frmGRDBchildGrid): the find box narrows the goods, the credit term of the circular in force is offered
     ' per good, a bad award amount and a missing term are refused, and the save writes the header and the lines.
     <Fact>
@@ -134,5 +153,44 @@ Public Class InvSaleJobsTests
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
                                  Assert.Equal({"9171 پيچ فولادي 4", "9172 پيچ فولادي 4"}, Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
                              End Sub)
+    End Sub
+
+    ' Visitors' commission (frmVisPorsant) on a fresh database: the empty rule table (B_BuzPardakhteVisSop) is told as the screen
+    ' opens, and loading refuses to compute without rules.
+    <Fact>
+    Public Sub VisitorsCommissionRefusesToComputeWithoutRules()
+        Dim Shown = Opened("فروش", "پورسانت ویزیتورها",
+                           Sub(F)
+                               Dim V = CType(F, Sale.frmVisPorsant)
+                               Assert.Equal(Pub1.objYear.Financyear, V.txtFinancyear.Text)
+                               Assert.Equal({".آیین نامه ها خالی است"}, Dialogs.Answering(Sub() V.CmdRet.PerformClick()))
+                           End Sub)
+        Assert.Equal({"آیین نامه خالی است"}, Shown)
+    End Sub
+
+    ' A branch customer (frmCompanyLimit) of a customers' class: a missing name is refused, then the detail account and the
+    ' customer's details are written; a second save updates them.
+    <Fact>
+    Public Sub BranchCustomerIsSavedAsDetailAccountWithItsDetails()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9171 Delete From A_DetailAccIdent Where DetailAccCode = 9171 Delete From A_DetailClass Where ClassCode = 9171" &
+                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9171, N'مشتريان شعب', 2)")
+               End Sub)
+        Dim Shown = Opened("فروش", "اطلاعات تكميلي مشتریان شعب",
+                           Sub(F)
+                               Dim L = CType(F, Sale.frmCompanyLimit)
+                               L.detailClass.SelectedValue = 9171
+                               L.CompanyCode.Text = "9171"
+                               L.Manager.Text = "رضايي" : L.Tel.Text = "02155550000"
+                               Assert.Equal({"نام تفصيل را وارد كنيد"}, Dialogs.Answering(Sub() L.cmdSave.PerformClick()))
+                               L.DetailAccDesc.Text = "فروشگاه آزمون نهصد و هفتاد و يك"
+                               Assert.Empty(Dialogs.Answering(Sub() L.cmdSave.PerformClick()).Where(Function(M) Not M.Contains("ثبت")))
+                               L.Tel.Text = "02155550001"
+                               Assert.Empty(Dialogs.Answering(Sub() L.cmdSave.PerformClick()).Where(Function(M) Not M.Contains("ثبت")))
+                           End Sub)
+        Assert.Empty(Shown)
+        Assert.Equal({"فروشگاه آزمون نهصد و هفتاد و يك 9171"}, Rows("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 9171"))
+        Assert.Equal({"رضايي 02155550001 9171"}, Rows("Select Manager, Tel, pType From CompanyPersonIdent Where CompanyCode = 9171"))
     End Sub
 End Class
