@@ -193,4 +193,58 @@ Public Class InvSaleJobsTests
         Assert.Equal({"فروشگاه آزمون نهصد و هفتاد و يك 9171"}, Rows("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 9171"))
         Assert.Equal({"رضايي 02155550001 9171"}, Rows("Select Manager, Tel, pType From CompanyPersonIdent Where CompanyCode = 9171"))
     End Sub
+
+    ' Right-clicks a node of the accounts tree (its menu acts on the node under the mouse) and picks a menu item, answering the
+    ' edit dialog it opens with Fill; returns the messages shown.
+    Private Shared Function Picked(Of D As Form)(ByVal T As Sale.frmAccTree, ByVal Key As String, ByVal Item As ToolStripMenuItem, ByVal Fill As Action(Of D)) As List(Of String)
+        Dim N = T.TreeView1.Nodes.Find(Key, True)(0)
+        N.EnsureVisible()
+        Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+        Assert.Equal(Key, T.Accnod.Node.Name)
+        Return Dialogs.Answering(Of D)(Sub() Item.PerformClick(), Sub(F)
+                                                                       Fill(F)
+                                                                       If F.Visible Then F.Close()
+                                                                   End Sub)
+    End Function
+
+    ' The accounts tree (frmAccTree) grows one level at a time through its four dialogs: a subgroup under a group, a total
+    ' under it, a detail account under that and a sibling group; the subgroup is renamed; each shows in the rebuilt tree.
+    <Fact>
+    Public Sub AccountTreeAddsEachLevelThroughItsDialog()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 917101 Delete From A_TotalAccIdent Where TotalAccCode = 9171" &
+                                   " Delete From A_AccSubGroup Where SubGrpCode = 917 Delete From A_AccGroup Where GrpCode = 97")
+               End Sub)
+        MainTests.FromRibbon("فروش", "نمودار درختي حسابها",
+                             Sub(F)
+                                 Dim T = CType(F, Sale.frmAccTree)
+                                 Assert.Empty(Picked(Of Sale.frmModSubGroup)(T, "G1", T.mInsertSubG, Sub(D)
+                                                                                                         D.txtSubGroupCode.Text = "917" : D.txtSubgroupDesc.Text = "بانكها"
+                                                                                                         D.cmdSave.PerformClick()
+                                                                                                     End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModTotalAcc)(T, "SG917", T.mInsertTotal, Sub(D)
+                                                                                                         D.txtTotalAccCode.Text = "9171" : D.txtTotalAccDesc.Text = "بانك ملي"
+                                                                                                         D.cmdSave.PerformClick()
+                                                                                                     End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModAstAcc)(T, "T9171", T.mInsertAst, Sub(D)
+                                                                                                      D.txtAstAccCode.Text = "917101" : D.txtAstAccDesc.Text = "جاري شعبه مركزي"
+                                                                                                      D.cmdSave.PerformClick()
+                                                                                                  End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModAccGroup)(T, "G1", T.mAccInsert, Sub(D)
+                                                                                                     D.txtGrpCode.Text = "97" : D.TxtGrpDesc.Text = "سرمايه گذاريها"
+                                                                                                     D.cmdSave.PerformClick()
+                                                                                                 End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModSubGroup)(T, "SG917", T.mAccModify, Sub(D)
+                                                                                                       Assert.Equal("بانكها", D.txtSubgroupDesc.Text)
+                                                                                                       D.txtSubgroupDesc.Text = "بانكهاي داخلي"
+                                                                                                       D.cmdSave.PerformClick()
+                                                                                                   End Sub))
+                                 Assert.Equal("ساختار حسابها\ترازنامه اي \دارايي هاي جاري\بانكهاي داخلي\بانك ملي   9171\جاري شعبه مركزي   917101", T.TreeView1.Nodes.Find("Ast917101", True)(0).FullPath)
+                                 Assert.Equal("R1", T.TreeView1.Nodes.Find("G97", True)(0).Parent.Name)
+                             End Sub)
+        Assert.Equal({"917 بانكهاي داخلي 1"}, Rows("Select SubGrpCode, SubGrpDesc, GrpCode From A_AccSubGroup Where SubGrpCode = 917"))
+        Assert.Equal({"9171 917 917101 9171"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode, A.TotalAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 9171"))
+        Assert.Equal({"سرمايه گذاريها 1"}, Rows("Select GrpDesc, GrpType From A_AccGroup Where GrpCode = 97"))
+    End Sub
 End Class
