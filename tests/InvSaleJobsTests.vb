@@ -43,10 +43,10 @@ Public Class InvSaleJobsTests
                                    " Delete From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171" &
                                    " Delete From GoodCredit Where AId In (Select AId From GoodCreditH Where Aref = N'I17')  Delete From GoodCreditH Where Aref = N'I17'" &
                                    " Delete From GoodAward Where AId = 9171  Delete From GoodAwardH Where AId = 9171" &
-                                   " Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (10101, 99991229, N'I17')" &
+                                   " Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (" & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I17')" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1001', 30, 1 From GoodCreditH Where Aref = N'I17'" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 60, 1 From GoodCreditH Where Aref = N'I17'" &
-                                   " Insert Into GoodAwardH (AId, FromDate, ToDate, Aref) Values (9171, 10101, 99991229, N'I17')" &
+                                   " Insert Into GoodAwardH (AId, FromDate, ToDate, Aref) Values (9171, " & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I17')" &
                                    " Insert Into GoodAward (AId, GoodCode, gcount, gaward) Values (9171, N'1002', 0, 100)")
                End Sub)
         MainTests.FromRibbon("انبار", "ثبت درخواست کالا",
@@ -214,7 +214,9 @@ Public Class InvSaleJobsTests
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 917101 Delete From A_TotalAccIdent Where TotalAccCode = 9171" &
-                                   " Delete From A_AccSubGroup Where SubGrpCode = 917 Delete From A_AccGroup Where GrpCode = 97")
+                                   " Delete From A_AccSubGroup Where SubGrpCode = 917 Delete From A_AccGroup Where GrpCode = 97" &
+                                   " Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode) Select Distinct A.TotalAccCode, N'حساب كل', 11 From A_AstAccIdent A" &
+                                   " Where Not Exists (Select 1 From A_TotalAccIdent T Where T.TotalAccCode = A.TotalAccCode)") ' the tree loads only a chart whose every detail account has its total (other tests seed some alone)
                End Sub)
         MainTests.FromRibbon("فروش", "نمودار درختي حسابها",
                              Sub(F)
