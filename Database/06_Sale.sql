@@ -362,3 +362,13 @@ CREATE VIEW A_vwFillSpec
 AS
 SELECT C.*, A.DetailClass FROM CompanyPersonIdent C JOIN A_DetailAccIdent A ON A.DetailAccCode = C.CompanyCode
 GO
+-- How the base-search dialogs (006 frmCustomBaseSearchNested, 013 frmBaseSearchNested) label a base type: its details, its base (FB) and the base's base (SB).
+CREATE VIEW SRCH_BaseSearch_NestedType
+AS
+SELECT B.TypeNo, B.TypeDsc, B.DescName3, B.BaseFlag, B.BaseName, B.DetailFlag1, B.DetailName1, B.DetailFlag2, B.DetailName2, CAST(0 AS bit) AS batchFlag,
+       FB.TypeDsc AS FBTypeDsc, FB.BaseFlag AS FBBaseFlag, FB.DetailFlag1 AS FBDetailFlag1, FB.DetailName1 AS FBDetailName1, FB.DetailFlag2 AS FBDetailFlag2, FB.DetailName2 AS FBDetailName2,
+       SB.TypeDsc AS SBTypeDsc, SB.DetailFlag1 AS SBDetailFlag1, SB.DetailName1 AS SBDetailName1, SB.DetailFlag2 AS SBDetailFlag2, SB.DetailName2 AS SBDetailName2
+FROM BaseType B
+LEFT JOIN BaseType FB ON FB.TypeNo = B.BaseTypeNo
+LEFT JOIN BaseType SB ON SB.TypeNo = FB.BaseTypeNo
+GO
