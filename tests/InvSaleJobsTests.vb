@@ -249,4 +249,35 @@ Public Class InvSaleJobsTests
         Assert.Equal({"9171 917 917101 9171"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode, A.TotalAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 9171"))
         Assert.Equal({"سرمايه گذاريها 1"}, Rows("Select GrpDesc, GrpType From A_AccGroup Where GrpCode = 97"))
     End Sub
+
+    ' Types a grid cell as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As Object, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    ' Supply sources (frmFormula): two rows typed into the blank row are inserted with the next IDs; a changed factor is updated.
+    <Fact>
+    Public Sub FormulaSourcesAreInsertedThenUpdated()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From I_GoodSource Where description Like N'منبع آزمون%'")
+               End Sub)
+        Dim Ids As String() = Nothing
+        MainTests.FromRibbon("انبار", "تغييرات در فرمول",
+                             Sub(F)
+                                 Dim G = C(F, "fg_I_GoodSource")
+                                 Dim R As Integer = G.Rows - 1
+                                 Typed(G, R, 1, "منبع آزمون الف") : Typed(G, R, 2, "3")
+                                 Typed(G, R + 1, 1, "منبع آزمون ب") : Typed(G, R + 1, 4, "1.5")
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Typed(G, R, 4, "2")
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Ids = {CStr(G.get_TextMatrix(R, 6)), CStr(G.get_TextMatrix(R + 1, 6))}
+                             End Sub)
+        Assert.Equal({Ids(0) & " منبع آزمون الف 3 2", Ids(1) & " منبع آزمون ب 0 1.5"},
+                     Rows("Select ID, description, PreparWeek, cof From I_GoodSource Where description Like N'منبع آزمون%' Order By ID"))
+    End Sub
 End Class

@@ -44,8 +44,8 @@ Friend Class frmFormula
                 Next j
                 cmd = "UPDATE I_GoodSource " & strVaule & " WHERE ID=" & NumericLiteral(fg_I_GoodSource.get_TextMatrix(i, 6))
                 r = SQLLib.ExecuteX(cmd, False, 200, False, True, 0, Nothing)
-                ' A nonzero result from ExecuteX is treated as a failed update.
-                If r <> 0 Then
+                ' ExecuteX gives the rows changed, or below 0 on an error.
+                If r < 0 Then
                     MsgBox(" ثبت نشد.سطر " & CStr(i))
                 End If
             ElseIf Trim(fg_I_GoodSource.get_TextMatrix(i, 1)) <> "" Then
@@ -85,7 +85,7 @@ Friend Class frmFormula
             If fg_I_GoodSource.get_TextMatrix(fg_I_GoodSource.Row, 6) <> "" Then
                 SSql = "DELETE FROM I_GoodSource WHERE ID=" & NumericLiteral(fg_I_GoodSource.get_TextMatrix(fg_I_GoodSource.Row, 6))
                 r = SQLLib.ExecuteX(SSql, False, 200, False, True, 0, Nothing)
-                If r <> 0 Then
+                If r < 0 Then
                     MsgBox("عمليات حذف از روي SqlServer انجام نشد")
                 End If
             End If
