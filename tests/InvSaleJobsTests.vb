@@ -280,4 +280,24 @@ Public Class InvSaleJobsTests
         Assert.Equal({Ids(0) & " منبع آزمون الف 3 2", Ids(1) & " منبع آزمون ب 0 1.5"},
                      Rows("Select ID, description, PreparWeek, cof From I_GoodSource Where description Like N'منبع آزمون%' Order By ID"))
     End Sub
+
+    ' Sets (frmSetIntroduction): a code typed in the blank row is inserted; its name and date typed next are kept when the
+    ' user moves to another row; a code that is no number is refused.
+    <Fact>
+    Public Sub CompanySetIsInsertedThenNamedAndAWordCodeIsRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID = 917")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
+                             Sub(F)
+                                 Dim G = CType(F, Sale.frmSetIntroduction).vsfCompanySets
+                                 Dim R As Integer = G.Rows - 1
+                                 Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "917")))
+                                 Typed(G, R, 2, "مجموعه شمال") : Typed(G, R, 3, "1405/02/01")
+                                 Assert.Empty(Dialogs.Answering(Sub() G.Select(1, 1)))
+                                 Assert.Equal({"كد مجموعه بايد يك مقدار عددي باشد"}, Dialogs.Answering(Sub() Typed(G, G.Rows - 1, 1, "الف")))
+                             End Sub)
+        Assert.Equal({"917 مجموعه شمال 1405/02/01"}, Rows("Select SetID, SetDesc, IntroductionDate From S_CompanySets Where SetID = 917"))
+    End Sub
 End Class
