@@ -300,4 +300,27 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Equal({"917 مجموعه شمال 1405/02/01"}, Rows("Select SetID, SetDesc, IntroductionDate From S_CompanySets Where SetID = 917"))
     End Sub
+
+    ' Personnel of sets (frmPersonelSets): a customer's person typed by code into the chosen set's list shows his details and
+    ' joins the set; an unknown code is refused.
+    <Fact>
+    Public Sub PersonJoinsTheChosenSetAndAnUnknownCodeIsRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918" &
+                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (918, N'مجموعه جنوب')" &
+                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, [Date], Credit) Values (9181, 9201, N'كريمي', N'خريدار', N'1405/01/10', 1)")
+               End Sub)
+        Opened("فروش", "تخصيص پرسنل به مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
+                                 P.dbcSets.SelectedValue = 918
+                                 P.cmdRetrieve.PerformClick()
+                                 Dim R As Integer = G.Rows - 1
+                                 Assert.Equal({"كد غير معتبر", "كد رابط بايد يك مقدار عددي باشد"}, Dialogs.Answering(Sub() Typed(G, R, 1, "99999")))
+                                 Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "9181")))
+                                 Assert.Equal("كريمي خريدار", G.TextMatrix(R, 2) & " " & G.TextMatrix(R, 3))
+                             End Sub)
+        Assert.Equal({"918"}, Rows("Select SetID From CompanyPersonels Where PersonID = 9181"))
+    End Sub
 End Class
