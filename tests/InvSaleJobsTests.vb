@@ -323,4 +323,30 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Equal({"918"}, Rows("Select SetID From CompanyPersonels Where PersonID = 9181"))
     End Sub
+
+    ' Unit pricing (frmUnitPricing): the goods of a category are listed for a customers' group, a changed fee is saved as the
+    ' group's price list of the date, and a second list for the same group and date is refused.
+    <Fact>
+    Public Sub UnitPriceListIsSavedOncePerGroupAndDate()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9175) Delete From A_detailGroup Where groupCode = 9175" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9175, N'عمده فروشان')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
+                                 P.mebDate.Focus() ' typed last: leaving a code box looks its text up in the combo, which Mono cannot match to a number key
+                                 P.txtDetailClass.Text = "9175" : P.txtGoodGroup.Text = "1" : P.mebDate.Text = "1405/03/01"
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 3) = "1001")
+                                 Typed(G, R, 5, "1500")
+                                 Assert.Equal({"عمليات انجام شد"}, Dialogs.Answering(Sub() P._cmdAction_1.PerformClick()))
+                                 P.cmdNew.PerformClick()
+                                 P.txtDetailClass.Text = "9175" : P.txtGoodGroup.Text = "1" : P.mebDate.Text = "1405/03/01"
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Assert.Contains("گروه تفضيلي انتخاب شده در تاريخ مورد نظر وجود دارد", String.Join(" ", Dialogs.Answering(Sub() P._cmdAction_1.PerformClick())))
+                             End Sub)
+        Assert.Equal({"1001 1500 1405/03/01"}, Rows("Select F.GoodCode, F.Fee, F.strExecutivDate From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9175"))
+    End Sub
 End Class
