@@ -349,4 +349,30 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Equal({"1001 1500 1405/03/01"}, Rows("Select F.GoodCode, F.Fee, F.strExecutivDate From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9175"))
     End Sub
+
+    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group, a second
+    ' save of the same group and good changes its price.
+    <Fact>
+    Public Sub GroupPriceOfAGoodIsSavedThenChanged()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9176) Delete From A_detailGroup Where groupCode = 9176" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9176, N'خرده فروشان')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmdetailgroupGoodFee)
+                                 If P.cmdIns.Text = "اضافه" Then P.cmdIns.PerformClick()
+                                 P.Groupcode.Text = "9176" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 Assert.Equal("مهره فولادي", P.GoodName.Text)
+                                 P.Fee.Text = "0" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                 Assert.Equal({"نرخ کالاراواردکنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.Fee.Text = "2500" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.Fee.Text = "2600" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                             End Sub)
+        Assert.Equal({"1002 2600"}, Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9176"))
+    End Sub
 End Class
