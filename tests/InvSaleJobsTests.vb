@@ -375,4 +375,22 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Equal({"1002 2600"}, Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9176"))
     End Sub
+
+    ' Stock correction (frmStockMod): the chosen warehouse's stock of the year is rebuilt from its receipt and delivery lines.
+    <Fact>
+    Public Sub StockCorrectionRebuildsTheWarehouseStockFromItsLines()
+        Dim Lines = "Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'1405' And H.InvCode = 1 And D.GoodCode = N'1001'"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Update GoodStock Set Stock = 999999 Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'")
+               End Sub)
+        MainTests.FromRibbon("انبار", "اصلاح موجودي لحظه اي",
+                             Sub(F)
+                                 Dim Inv = C(F, "Inv")
+                                 Inv.SelectedValue = CShort(1)
+                                 Members.Invoke(Inv, "OnClick", EventArgs.Empty)
+                                 Assert.Equal({"پايان محاسبات"}, Dialogs.Answering(Sub() C(F, "m_save").PerformClick()))
+                             End Sub)
+        Ui.Run(Sub() Assert.Equal(CDbl(TestDb.Scalar(Lines)), CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'"))))
+    End Sub
 End Class
