@@ -14,6 +14,25 @@ Public Class InvSaleJobsTests
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
     End Function
 
+    ' As MainTests.FromRibbon, for a screen that speaks as it opens: returns what its opening showed.
+    Private Shared Function Opened(ByVal Tab As String, ByVal Button As String, ByVal Check As Action(Of Form)) As List(Of String)
+        Dim Shown As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
+                       Shown = Dialogs.Answering(Sub() Btn.PerformClick())
+                       Check(M.MdiChildren.Single)
+                   Finally
+                       Dialogs.Answering(Sub() M.Close())
+                   End Try
+               End Sub)
+        Return Shown
+    End Function
+
     ' A sales request (frmGRDBchildGrid): the find box narrows the goods, the credit term of the circular in force is offered
     ' per good, a bad award amount and a missing term are refused, and the save writes the header and the lines.
     <Fact>
@@ -24,10 +43,10 @@ Public Class InvSaleJobsTests
                                    " Delete From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171" &
                                    " Delete From GoodCredit Where AId In (Select AId From GoodCreditH Where Aref = N'I17')  Delete From GoodCreditH Where Aref = N'I17'" &
                                    " Delete From GoodAward Where AId = 9171  Delete From GoodAwardH Where AId = 9171" &
-                                   " Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (10101, 99991229, N'I17')" &
+                                   " Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (" & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I17')" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1001', 30, 1 From GoodCreditH Where Aref = N'I17'" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 60, 1 From GoodCreditH Where Aref = N'I17'" &
-                                   " Insert Into GoodAwardH (AId, FromDate, ToDate, Aref) Values (9171, 10101, 99991229, N'I17')" &
+                                   " Insert Into GoodAwardH (AId, FromDate, ToDate, Aref) Values (9171, " & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I17')" &
                                    " Insert Into GoodAward (AId, GoodCode, gcount, gaward) Values (9171, N'1002', 0, 100)")
                End Sub)
         MainTests.FromRibbon("انبار", "ثبت درخواست کالا",
@@ -134,5 +153,244 @@ Public Class InvSaleJobsTests
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
                                  Assert.Equal({"9171 پيچ فولادي 4", "9172 پيچ فولادي 4"}, Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
                              End Sub)
+    End Sub
+
+    ' Visitors' commission (frmVisPorsant) on a fresh database: the empty rule table (B_BuzPardakhteVisSop) is told as the screen
+    ' opens, and loading refuses to compute without rules.
+    <Fact>
+    Public Sub VisitorsCommissionRefusesToComputeWithoutRules()
+        Dim Shown = Opened("فروش", "پورسانت ویزیتورها",
+                           Sub(F)
+                               Dim V = CType(F, Sale.frmVisPorsant)
+                               Assert.Equal(Pub1.objYear.Financyear, V.txtFinancyear.Text)
+                               Assert.Equal({".آیین نامه ها خالی است"}, Dialogs.Answering(Sub() V.CmdRet.PerformClick()))
+                           End Sub)
+        Assert.Equal({"آیین نامه خالی است"}, Shown)
+    End Sub
+
+    ' A branch customer (frmCompanyLimit) of a customers' class: a missing name is refused, then the detail account and the
+    ' customer's details are written; a second save updates them.
+    <Fact>
+    Public Sub BranchCustomerIsSavedAsDetailAccountWithItsDetails()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9171 Delete From A_DetailAccIdent Where DetailAccCode = 9171 Delete From A_DetailClass Where ClassCode = 9171" &
+                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9171, N'مشتريان شعب', 2)")
+               End Sub)
+        Dim Shown = Opened("فروش", "اطلاعات تكميلي مشتریان شعب",
+                           Sub(F)
+                               Dim L = CType(F, Sale.frmCompanyLimit)
+                               L.detailClass.SelectedValue = 9171
+                               L.CompanyCode.Text = "9171"
+                               L.Manager.Text = "رضايي" : L.Tel.Text = "02155550000"
+                               Assert.Equal({"نام تفصيل را وارد كنيد"}, Dialogs.Answering(Sub() L.cmdSave.PerformClick()))
+                               L.DetailAccDesc.Text = "فروشگاه آزمون نهصد و هفتاد و يك"
+                               Assert.Empty(Dialogs.Answering(Sub() L.cmdSave.PerformClick()).Where(Function(M) Not M.Contains("ثبت")))
+                               L.Tel.Text = "02155550001"
+                               Assert.Empty(Dialogs.Answering(Sub() L.cmdSave.PerformClick()).Where(Function(M) Not M.Contains("ثبت")))
+                           End Sub)
+        Assert.Empty(Shown)
+        Assert.Equal({"فروشگاه آزمون نهصد و هفتاد و يك 9171"}, Rows("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 9171"))
+        Assert.Equal({"رضايي 02155550001 9171"}, Rows("Select Manager, Tel, pType From CompanyPersonIdent Where CompanyCode = 9171"))
+    End Sub
+
+    ' Right-clicks a node of the accounts tree (its menu acts on the node under the mouse) and picks a menu item, answering the
+    ' edit dialog it opens with Fill; returns the messages shown.
+    Private Shared Function Picked(Of D As Form)(ByVal T As Sale.frmAccTree, ByVal Key As String, ByVal Item As ToolStripMenuItem, ByVal Fill As Action(Of D)) As List(Of String)
+        Dim N = T.TreeView1.Nodes.Find(Key, True)(0)
+        N.EnsureVisible()
+        Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+        Assert.Equal(Key, T.Accnod.Node.Name)
+        Return Dialogs.Answering(Of D)(Sub() Item.PerformClick(), Sub(F)
+                                                                       Fill(F)
+                                                                       If F.Visible Then F.Close()
+                                                                   End Sub)
+    End Function
+
+    ' The accounts tree (frmAccTree) grows one level at a time through its four dialogs: a subgroup under a group, a total
+    ' under it, a detail account under that and a sibling group; the subgroup is renamed; each shows in the rebuilt tree.
+    <Fact>
+    Public Sub AccountTreeAddsEachLevelThroughItsDialog()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 917101 Delete From A_TotalAccIdent Where TotalAccCode = 9171" &
+                                   " Delete From A_AccSubGroup Where SubGrpCode = 917 Delete From A_AccGroup Where GrpCode = 97" &
+                                   " Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode) Select Distinct A.TotalAccCode, N'حساب كل', 11 From A_AstAccIdent A" &
+                                   " Where Not Exists (Select 1 From A_TotalAccIdent T Where T.TotalAccCode = A.TotalAccCode)") ' the tree loads only a chart whose every detail account has its total (other tests seed some alone)
+               End Sub)
+        MainTests.FromRibbon("فروش", "نمودار درختي حسابها",
+                             Sub(F)
+                                 Dim T = CType(F, Sale.frmAccTree)
+                                 Assert.Empty(Picked(Of Sale.frmModSubGroup)(T, "G1", T.mInsertSubG, Sub(D)
+                                                                                                         D.txtSubGroupCode.Text = "917" : D.txtSubgroupDesc.Text = "بانكها"
+                                                                                                         D.cmdSave.PerformClick()
+                                                                                                     End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModTotalAcc)(T, "SG917", T.mInsertTotal, Sub(D)
+                                                                                                         D.txtTotalAccCode.Text = "9171" : D.txtTotalAccDesc.Text = "بانك ملي"
+                                                                                                         D.cmdSave.PerformClick()
+                                                                                                     End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModAstAcc)(T, "T9171", T.mInsertAst, Sub(D)
+                                                                                                      D.txtAstAccCode.Text = "917101" : D.txtAstAccDesc.Text = "جاري شعبه مركزي"
+                                                                                                      D.cmdSave.PerformClick()
+                                                                                                  End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModAccGroup)(T, "G1", T.mAccInsert, Sub(D)
+                                                                                                     D.txtGrpCode.Text = "97" : D.TxtGrpDesc.Text = "سرمايه گذاريها"
+                                                                                                     D.cmdSave.PerformClick()
+                                                                                                 End Sub))
+                                 Assert.Empty(Picked(Of Sale.frmModSubGroup)(T, "SG917", T.mAccModify, Sub(D)
+                                                                                                       Assert.Equal("بانكها", D.txtSubgroupDesc.Text)
+                                                                                                       D.txtSubgroupDesc.Text = "بانكهاي داخلي"
+                                                                                                       D.cmdSave.PerformClick()
+                                                                                                   End Sub))
+                                 Assert.Equal("ساختار حسابها\ترازنامه اي \دارايي هاي جاري\بانكهاي داخلي\بانك ملي   9171\جاري شعبه مركزي   917101", T.TreeView1.Nodes.Find("Ast917101", True)(0).FullPath)
+                                 Assert.Equal("R1", T.TreeView1.Nodes.Find("G97", True)(0).Parent.Name)
+                             End Sub)
+        Assert.Equal({"917 بانكهاي داخلي 1"}, Rows("Select SubGrpCode, SubGrpDesc, GrpCode From A_AccSubGroup Where SubGrpCode = 917"))
+        Assert.Equal({"9171 917 917101 9171"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode, A.TotalAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 9171"))
+        Assert.Equal({"سرمايه گذاريها 1"}, Rows("Select GrpDesc, GrpType From A_AccGroup Where GrpCode = 97"))
+    End Sub
+
+    ' Types a grid cell as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As Object, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    ' Supply sources (frmFormula): two rows typed into the blank row are inserted with the next IDs; a changed factor is updated.
+    <Fact>
+    Public Sub FormulaSourcesAreInsertedThenUpdated()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From I_GoodSource Where description Like N'منبع آزمون%'")
+               End Sub)
+        Dim Ids As String() = Nothing
+        MainTests.FromRibbon("انبار", "تغييرات در فرمول",
+                             Sub(F)
+                                 Dim G = C(F, "fg_I_GoodSource")
+                                 Dim R As Integer = G.Rows - 1
+                                 Typed(G, R, 1, "منبع آزمون الف") : Typed(G, R, 2, "3")
+                                 Typed(G, R + 1, 1, "منبع آزمون ب") : Typed(G, R + 1, 4, "1.5")
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Typed(G, R, 4, "2")
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Ids = {CStr(G.get_TextMatrix(R, 6)), CStr(G.get_TextMatrix(R + 1, 6))}
+                             End Sub)
+        Assert.Equal({Ids(0) & " منبع آزمون الف 3 2", Ids(1) & " منبع آزمون ب 0 1.5"},
+                     Rows("Select ID, description, PreparWeek, cof From I_GoodSource Where description Like N'منبع آزمون%' Order By ID"))
+    End Sub
+
+    ' Sets (frmSetIntroduction): a code typed in the blank row is inserted; its name and date typed next are kept when the
+    ' user moves to another row; a code that is no number is refused.
+    <Fact>
+    Public Sub CompanySetIsInsertedThenNamedAndAWordCodeIsRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID = 917")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
+                             Sub(F)
+                                 Dim G = CType(F, Sale.frmSetIntroduction).vsfCompanySets
+                                 Dim R As Integer = G.Rows - 1
+                                 Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "917")))
+                                 Typed(G, R, 2, "مجموعه شمال") : Typed(G, R, 3, "1405/02/01")
+                                 Assert.Empty(Dialogs.Answering(Sub() G.Select(1, 1)))
+                                 Assert.Equal({"كد مجموعه بايد يك مقدار عددي باشد"}, Dialogs.Answering(Sub() Typed(G, G.Rows - 1, 1, "الف")))
+                             End Sub)
+        Assert.Equal({"917 مجموعه شمال 1405/02/01"}, Rows("Select SetID, SetDesc, IntroductionDate From S_CompanySets Where SetID = 917"))
+    End Sub
+
+    ' Personnel of sets (frmPersonelSets): a customer's person typed by code into the chosen set's list shows his details and
+    ' joins the set; an unknown code is refused.
+    <Fact>
+    Public Sub PersonJoinsTheChosenSetAndAnUnknownCodeIsRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918" &
+                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (918, N'مجموعه جنوب')" &
+                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, [Date], Credit) Values (9181, 9201, N'كريمي', N'خريدار', N'1405/01/10', 1)")
+               End Sub)
+        Opened("فروش", "تخصيص پرسنل به مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
+                                 P.dbcSets.SelectedValue = 918
+                                 P.cmdRetrieve.PerformClick()
+                                 Dim R As Integer = G.Rows - 1
+                                 Assert.Equal({"كد غير معتبر", "كد رابط بايد يك مقدار عددي باشد"}, Dialogs.Answering(Sub() Typed(G, R, 1, "99999")))
+                                 Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "9181")))
+                                 Assert.Equal("كريمي خريدار", G.TextMatrix(R, 2) & " " & G.TextMatrix(R, 3))
+                             End Sub)
+        Assert.Equal({"918"}, Rows("Select SetID From CompanyPersonels Where PersonID = 9181"))
+    End Sub
+
+    ' Unit pricing (frmUnitPricing): the goods of a category are listed for a customers' group, a changed fee is saved as the
+    ' group's price list of the date, and a second list for the same group and date is refused.
+    <Fact>
+    Public Sub UnitPriceListIsSavedOncePerGroupAndDate()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9175) Delete From A_detailGroup Where groupCode = 9175" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9175, N'عمده فروشان')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
+                                 P.mebDate.Focus() ' typed last: leaving a code box looks its text up in the combo, which Mono cannot match to a number key
+                                 P.txtDetailClass.Text = "9175" : P.txtGoodGroup.Text = "1" : P.mebDate.Text = "1405/03/01"
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 3) = "1001")
+                                 Typed(G, R, 5, "1500")
+                                 Assert.Equal({"عمليات انجام شد"}, Dialogs.Answering(Sub() P._cmdAction_1.PerformClick()))
+                                 P.cmdNew.PerformClick()
+                                 P.txtDetailClass.Text = "9175" : P.txtGoodGroup.Text = "1" : P.mebDate.Text = "1405/03/01"
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Assert.Contains("گروه تفضيلي انتخاب شده در تاريخ مورد نظر وجود دارد", String.Join(" ", Dialogs.Answering(Sub() P._cmdAction_1.PerformClick())))
+                             End Sub)
+        Assert.Equal({"1001 1500 1405/03/01"}, Rows("Select F.GoodCode, F.Fee, F.strExecutivDate From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9175"))
+    End Sub
+
+    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group, a second
+    ' save of the same group and good changes its price.
+    <Fact>
+    Public Sub GroupPriceOfAGoodIsSavedThenChanged()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9176) Delete From A_detailGroup Where groupCode = 9176" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9176, N'خرده فروشان')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmdetailgroupGoodFee)
+                                 If P.cmdIns.Text = "اضافه" Then P.cmdIns.PerformClick()
+                                 P.Groupcode.Text = "9176" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 Assert.Equal("مهره فولادي", P.GoodName.Text)
+                                 P.Fee.Text = "0" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                 Assert.Equal({"نرخ کالاراواردکنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.Fee.Text = "2500" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.Fee.Text = "2600" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                             End Sub)
+        Assert.Equal({"1002 2600"}, Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9176"))
+    End Sub
+
+    ' Stock correction (frmStockMod): the chosen warehouse's stock of the year is rebuilt from its receipt and delivery lines.
+    <Fact>
+    Public Sub StockCorrectionRebuildsTheWarehouseStockFromItsLines()
+        Dim Lines = "Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'1405' And H.InvCode = 1 And D.GoodCode = N'1001'"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Update GoodStock Set Stock = 999999 Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'")
+               End Sub)
+        MainTests.FromRibbon("انبار", "اصلاح موجودي لحظه اي",
+                             Sub(F)
+                                 Dim Inv = C(F, "Inv")
+                                 Inv.SelectedValue = CShort(1)
+                                 Members.Invoke(Inv, "OnClick", EventArgs.Empty)
+                                 Assert.Equal({"پايان محاسبات"}, Dialogs.Answering(Sub() C(F, "m_save").PerformClick()))
+                             End Sub)
+        Ui.Run(Sub() Assert.Equal(CDbl(TestDb.Scalar(Lines)), CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'"))))
     End Sub
 End Class
