@@ -287,4 +287,66 @@ Public Class RPJobsTests
         Assert.Equal("940601:False: 940602:True:1405/11/05", String.Join(" ", SQLLib.SelectX("Select CheqNo, BankDif, IsNull(BankDifDateStr, '') From RecPay Where DevID = 2 And CheqNo In (940601, 940602) Order By CheqNo").Rows.Cast(Of DataRow).
                                                                             Select(Function(R) String.Join(":", R.ItemArray))))
     End Sub
+
+    ' Runs Act pressing the first button (Yes, or OK) of every message box it shows; returns their texts.
+    Private Shared Function SayingYes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name.Contains("MessageBox")).ToList()
+                                    Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                    B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    <Fact>
+    Public Sub VoucherEnteredByHandIsSavedBalancedAndAnUnbalancedOneIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (11191, 11192) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11191, N'تنخواه گردان آزمون', 111, 1, 0, 1) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11192, N'صندوق شعبه آزمون', 111, 1, 0, 1) " &
+                        "Delete From A_AstDetAllow Where AstAccCode In (11191, 11192) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11191, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11192, 1, 1)")
+        Dim No = 0
+        FromMali(Sub(F)
+            F.TempDocNo.Text = "جديد"
+            Assert.Empty(Shown(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter))))
+            F.DocDesc.Text = "انتقال وجه به تنخواه"
+            For Each C In {Tuple.Create(1, 1, "11191"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "تنخواه"), Tuple.Create(1, 7, "250000"),
+                           Tuple.Create(2, 1, "11192"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "از صندوق"), Tuple.Create(2, 8, "200000")}
+                Assert.Empty(Shown(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+            Next
+            Assert.Equal("تنخواه گردان آزمون", F.fgList.TextMatrix(1, 2))
+            Assert.Equal({" سند بالانس نيست"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Empty(Shown(Sub() Typed(F.fgList, 2, 8, "250000")))
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            No = CInt(F.TempDocNo.Text)
+        End Sub)
+        Assert.Equal("11191:1001:250000:0 11192:1001:0:250000", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By DebtPrice Desc").Rows.Cast(Of DataRow).
+                                                                                 Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
+        Assert.Equal("انتقال وجه به تنخواه", CStr(TestDb.Scalar("Select DocDesc From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
+    End Sub
+
+    Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = "صدور سند")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Check(CType(M.MdiChildren.Single, RP.frmDocumentRecodring))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
 End Class
