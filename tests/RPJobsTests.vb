@@ -308,22 +308,33 @@ Public Class RPJobsTests
     End Function
 
     <Fact>
-    Public Sub VoucherEnteredByHandIsSavedBalancedAndAnUnbalancedOneIsRefused()
+    Public Sub VoucherEnteredByHandWithAStandardArticleIsSavedBalancedAndAnUnbalancedOneIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (11191, 11192) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11191, N'تنخواه گردان آزمون', 111, 1, 0, 1) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11192, N'صندوق شعبه آزمون', 111, 1, 0, 1) " &
-                        "Delete From A_AstDetAllow Where AstAccCode In (11191, 11192) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11191, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11192, 1, 1)")
+                        "Delete From A_AstDetAllow Where AstAccCode In (11191, 11192) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11191, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11192, 1, 1) " &
+                        "Delete From A_ArticleIdent Where ArticleCode = 9441 Insert Into A_ArticleIdent (ArticleCode, ArticleDesc) Values (9441, N'شارژ تنخواه گردان')")
         Dim No = 0
         FromMali(Sub(F)
             F.TempDocNo.Text = "جديد"
             Assert.Empty(Shown(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter))))
             F.DocDesc.Text = "انتقال وجه به تنخواه"
-            For Each C In {Tuple.Create(1, 1, "11191"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "تنخواه"), Tuple.Create(1, 7, "250000"),
+            For Each C In {Tuple.Create(1, 1, "11191"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 7, "250000"),
                            Tuple.Create(2, 1, "11192"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "از صندوق"), Tuple.Create(2, 8, "200000")}
                 Assert.Empty(Shown(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
             Next
             Assert.Equal("تنخواه گردان آزمون", F.fgList.TextMatrix(1, 2))
+            ' F2 in the article cell opens the standard articles; the user takes one.
+            F.fgList.Select(1, 6)
+            Assert.True(F.fgList.StartEditing(1, 6))
+            Assert.Empty(Dialogs.Answering(Of RP.frmArticleHelp)(Sub() Members.Invoke(F, "fgList_KeyUpEdit", F.fgList, New C1.Win.C1FlexGrid.KeyEditEventArgs(1, 6, Keys.F2)),
+                Sub(H)
+                    H.dgArticle.Row = Enumerable.Range(1, H.dgArticle.Rows - 1).Single(Function(R) H.dgArticle.TextMatrix(R, 0) = "شارژ تنخواه گردان")
+                    H.dgArticle.Col = 0
+                    H.cmdOk.PerformClick()
+                End Sub))
+            Assert.Equal("شارژ تنخواه گردان", F.fgList.TextMatrix(1, 6))
             Assert.Equal({" سند بالانس نيست"}, Shown(Sub() F.cmdSave.PerformClick()))
             Assert.Empty(Shown(Sub() Typed(F.fgList, 2, 8, "250000")))
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
