@@ -238,13 +238,13 @@ DELETE FROM RecPayItem WHERE idRP = @idRP
 DELETE FROM RecPay WHERE idRP = @idRP
 GO
 -- The accounting voucher of a receipt/payment: the instrument's account against each row's source/use account (debit for a receipt,
--- credit for a payment), on document @tempDocNo or, with -1, on the next temporary number of the year. RecPay keeps the document and its idAutoDoc.
+-- credit for a payment), each line on the voucher's branch as its cost center (a row's own branch first), on document @tempDocNo or, with -1, on the next temporary number of the year. RecPay keeps the document and its idAutoDoc.
 CREATE PROCEDURE R_spCreateAutoDocument @sysCode smallint, @UserCode int, @idRP int, @tempDocNo int
 AS
 DECLARE @FinancYear nvarchar(4), @DevID smallint, @RPCode smallint, @Date int, @StrDate nvarchar(10), @Price decimal(18,0), @Desc nvarchar(500), @Detail2 int,
-    @AstCode int, @OpCode int, @idAutoDoc int, @No int
+    @AstCode int, @OpCode int, @idAutoDoc int, @No int, @Branch int
 SELECT @FinancYear = R.FinancYear, @DevID = R.DevID, @RPCode = R.RPCode, @Date = R.ReceiveDate, @StrDate = R.StrReceiveDate, @Price = R.Price,
-    @Desc = D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(R.Description, ''), @Detail2 = R.DetailCode2, @AstCode = D.AstCode, @OpCode = D.DocOpCode
+    @Desc = D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(R.Description, ''), @Detail2 = R.DetailCode2, @AstCode = D.AstCode, @OpCode = D.DocOpCode, @Branch = R.Branch
 FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID WHERE R.idRP = @idRP
 IF @FinancYear IS NULL RETURN
 IF @tempDocNo = -1 OR @tempDocNo IS NULL
@@ -254,12 +254,12 @@ IF NOT EXISTS (SELECT 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear AND T
     VALUES (@FinancYear, @tempDocNo, @Desc, @Date, @StrDate, 1, @sysCode, @UserCode, @OpCode)
 INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, @sysCode, @FinancYear, @tempDocNo)
 SET @idAutoDoc = SCOPE_IDENTITY()
-INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
-SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, @AstCode, NULLIF(@Detail2, 0), @Desc,
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, @AstCode, NULLIF(@Detail2, 0), NULLIF(@Branch, 0), @Desc,
     CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @AstCode
-INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
-SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, T.AstCode, NULLIF(I.DetailCode1, 0), ISNULL(I.RowDesc, @Desc),
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @tempDocNo, @idAutoDoc, A.TotalAccCode, T.AstCode, NULLIF(I.DetailCode1, 0), ISNULL(NULLIF(I.BranchItem, 0), NULLIF(@Branch, 0)), ISNULL(I.RowDesc, @Desc),
     CASE WHEN @RPCode = 1 THEN 0 ELSE I.RowPrice END, CASE WHEN @RPCode = 1 THEN I.RowPrice ELSE 0 END
 FROM RecPayItem I INNER JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstCode
 WHERE I.idRP = @idRP
@@ -274,14 +274,14 @@ SET @sql = 'INSERT INTO R_RPStatusHeader (' + @Fields + ', StatusSerial) VALUES 
 EXEC (@sql)
 GO
 -- The voucher of one cheque's status change: the new status's account (or @AstAcc, the source/use chosen) against the account the
--- cheque stood on before (the previous status's account, else the instrument's), for the cheque's amount; the status row keeps it.
+-- cheque stood on before (the previous status's account, else the instrument's), for the cheque's amount, on its branch; the status row keeps it.
 CREATE PROCEDURE R_spCreateAutoDoc_stChng @idStatus int, @OpCode int, @sysCode smallint, @AstAcc int, @DetailAcc2 int, @PArticl4 nvarchar(200), @UserCode int
 AS
 DECLARE @idRP int, @FinancYear nvarchar(4), @DevID smallint, @Status smallint, @Date int, @StrDate nvarchar(10), @RPCode smallint, @Price decimal(18,0),
-    @NewAst int, @OldAst int, @OldDetail int, @Desc nvarchar(500), @No int, @idAutoDoc int
+    @NewAst int, @OldAst int, @OldDetail int, @Desc nvarchar(500), @No int, @idAutoDoc int, @Branch int
 SELECT @idRP = S.idRP, @FinancYear = S.FinancYear, @DevID = S.DevID, @Status = S.StatusCode, @Date = S.StatusDate, @StrDate = S.StrStatusDate,
     @NewAst = T.AstCode, @Desc = T.StatusName + N' ' + D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(CAST(R.CheqNo AS nvarchar(20)), '') + ISNULL(@PArticl4, ''),
-    @RPCode = R.RPCode, @Price = R.Price, @OldAst = D.AstCode, @OldDetail = R.DetailCode2
+    @RPCode = R.RPCode, @Price = R.Price, @OldAst = D.AstCode, @OldDetail = R.DetailCode2, @Branch = R.Branch
 FROM R_RPStatus S INNER JOIN RecPay R ON R.idRP = S.idRP INNER JOIN R_Device D ON D.DevID = S.DevID
     LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode
 WHERE S.idStatus = @idStatus
@@ -295,11 +295,11 @@ INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate,
 VALUES (@FinancYear, @No, @Desc, @Date, @StrDate, 1, @sysCode, @UserCode, @OpCode)
 INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, @sysCode, @FinancYear, @No)
 SET @idAutoDoc = SCOPE_IDENTITY()
-INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
-SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @NewAst, NULLIF(@DetailAcc2, 0), @Desc, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @NewAst, NULLIF(@DetailAcc2, 0), NULLIF(@Branch, 0), @Desc, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @NewAst
-INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
-SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail, 0), @Desc, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail, 0), NULLIF(@Branch, 0), @Desc, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
@@ -360,6 +360,19 @@ AS
 SELECT R.idRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheqDate, R.cheqDate AS CheqDate, R.Price, R.DetailCode2, CAST(R.BankDif AS int) AS BankDif,
     R.BankDifDateStr AS BankDate, D.DevName, D.dateName, D.BankFlag
 FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
+GO
+-- The article search (frmSearchDocument): voucher lines of the year between two dates, subsidiary and detail ranges, with the article
+-- text in them and/or the amount on either side, on the cost centers checked (@Invs, their codes separated by commas; empty: all).
+CREATE PROCEDURE AF22_P2 @FromAst int, @ToAst int, @FromDet int, @ToDet int, @FinancYear nvarchar(4), @SDate int, @EDate int, @DocType int,
+    @Article nvarchar(500), @Price decimal(18,0), @Invs nvarchar(4000)
+AS
+SELECT I.TempDocNo, D.AlDocNo, D.strDocDate, I.AstAccCode, I.DetailAccCode, I.ArticleDesc, I.DebtPrice, I.CredPrice, I.DetailAccCode2
+FROM A_AccDocItems I INNER JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+WHERE I.FinancYear = @FinancYear AND D.DocDate BETWEEN @SDate AND @EDate AND I.AstAccCode BETWEEN @FromAst AND @ToAst
+    AND ISNULL(I.DetailAccCode, 0) BETWEEN @FromDet AND @ToDet
+    AND (@Article IS NULL OR I.ArticleDesc LIKE N'%' + @Article + N'%') AND (@Price IS NULL OR I.DebtPrice = @Price OR I.CredPrice = @Price)
+    AND (ISNULL(@Invs, '') = '' OR CHARINDEX(',' + CAST(I.DetailAccCode2 AS nvarchar(20)) + ',', ',' + REPLACE(@Invs, ' ', '') + ',') > 0)
+ORDER BY D.DocDate, I.TempDocNo, I.idRow
 GO
 -- The instruments as frmBankDiffNew looks them up by IdRP (whether one is reconciled before it clears it).
 CREATE VIEW RecPayHV_New

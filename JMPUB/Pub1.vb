@@ -226,8 +226,9 @@ Public Module Pub1
         Main = 0
         View = 1
         Browsing = 1
-        ShowMode = 1
-        dsplyOnly = 1
+        ' A voucher shown read-only: frmDocumentRecodring's SetState tells it apart from Browsing (the empty form).
+        ShowMode = 7
+        dsplyOnly = 7
         mView = 1
         sfsView = 3
         EnmBrowseState = 1

@@ -345,6 +345,61 @@ Public Class RPJobsTests
         Assert.Equal("انتقال وجه به تنخواه", CStr(TestDb.Scalar("Select DocDesc From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
     End Sub
 
+    <Fact>
+    Public Sub ArticleSearchFromTheSubsidiaryBalanceFindsTheReceiptsLineAndOpensItsVoucher()
+        Seeded()
+        Dim DocNo = 0
+        FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 330000
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 330000, "بابت قرارداد 9451")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            DocNo = CInt(F.TempDocNo.Text)
+        End Sub)
+        Dim Found As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Boxes = Dialogs.Answering(Of Form)(Sub() Call New Mali.frmAstOverView().outcall("1405", "1405/01/01", "1405/12/29", 113, "حسابهاي دريافتني"),
+                           Sub(D)
+                               If TypeOf D Is Mali.frmAstOverView Then
+                                   ' Clicked after this tick returns, so the search dialog it opens is answered in turn.
+                                   D.BeginInvoke(Sub()
+                                                     CType(D, Mali.frmAstOverView).Cmdsearch.PerformClick()
+                                                     D.Close()
+                                                 End Sub)
+                               ElseIf TypeOf D Is RP.frmSearchDocument Then
+                                   Dim S = CType(D, RP.frmSearchDocument)
+                                   S.Article.Text = "قرارداد 9451"
+                                   Members.Invoke(S, "Value_KeyDown", S.Value, New KeyEventArgs(Keys.Enter))
+                                   Found.Add(S.ArticleDesc.Text)
+                                   S.BeginInvoke(Sub()
+                                                     Try
+                                                         S.cmdShowDoc.PerformClick()
+                                                         Dim V = Application.OpenForms.OfType(Of RP.frmDocumentRecodring).Single
+                                                         Found.Add(V.TempDocNo.Text & ":" & String.Join(",", Enumerable.Range(1, V.fgList.Rows - 1).Select(Function(R) V.fgList.TextMatrix(R, 1) & "/" & V.fgList.TextMatrix(R, 6))))
+                                                         V.Close()
+                                                     Catch Ex As Exception
+                                                         Found.Add(Ex.ToString)
+                                                     Finally
+                                                         S.Close()
+                                                     End Try
+                                                 End Sub)
+                               End If
+                           End Sub)
+                       Assert.Empty(Boxes)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal(2, Found.Count)
+        Assert.Equal("بابت قرارداد 9451", Found(0))
+        Assert.StartsWith(DocNo & ":11101/", Found(1))
+        Assert.EndsWith(",11301/بابت قرارداد 9451", Found(1))
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
