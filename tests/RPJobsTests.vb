@@ -400,6 +400,23 @@ Public Class RPJobsTests
         Assert.EndsWith(",11301/بابت قرارداد 9451", Found(1))
     End Sub
 
+    <Fact>
+    Public Sub OverdueInvoiceIsListedAndPutInATypeGroup()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 Delete From TypeGroups Where TGCode = 9461 Delete From TypeGroupsAccess Where TGCode = 9461 " &
+                        "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0) " &
+                        "Insert Into TypeGroups (TGCode, TGName) Values (9461, N'پيگيري حقوقي') Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (4, 12, 9461)")
+        FromRibbon("تغییر وضعیت فاکتورها", 0, Sub(G)
+            Dim F = CType(G, RP.frmFactsStatus)
+            Assert.Empty(Shown(Sub() F.CmdRet.PerformClick()))
+            Dim R = Enumerable.Range(1, F.FgList.Rows - 1).Single(Function(I) F.FgList.TextMatrix(I, 1) = "9461")
+            Assert.Equal("900000", F.FgList.TextMatrix(R, 9))
+            Typed(F.FgList, R, 14, "9461   پيگيري حقوقي")
+            Assert.Equal({"تغييرات ثبت شد"}, Shown(Sub() F.CmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal(9461, CInt(TestDb.Scalar("Select TGCode From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461")))
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
