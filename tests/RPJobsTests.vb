@@ -287,4 +287,149 @@ Public Class RPJobsTests
         Assert.Equal("940601:False: 940602:True:1405/11/05", String.Join(" ", SQLLib.SelectX("Select CheqNo, BankDif, IsNull(BankDifDateStr, '') From RecPay Where DevID = 2 And CheqNo In (940601, 940602) Order By CheqNo").Rows.Cast(Of DataRow).
                                                                             Select(Function(R) String.Join(":", R.ItemArray))))
     End Sub
+
+    ' Runs Act pressing the first button (Yes, or OK) of every message box it shows; returns their texts.
+    Private Shared Function SayingYes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.GetType.Name.Contains("MessageBox")).ToList()
+                                    Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                    B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    <Fact>
+    Public Sub VoucherEnteredByHandWithAStandardArticleIsSavedBalancedAndAnUnbalancedOneIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (11191, 11192) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11191, N'تنخواه گردان آزمون', 111, 1, 0, 1) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11192, N'صندوق شعبه آزمون', 111, 1, 0, 1) " &
+                        "Delete From A_AstDetAllow Where AstAccCode In (11191, 11192) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11191, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11192, 1, 1) " &
+                        "Delete From A_ArticleIdent Where ArticleCode = 9441 Insert Into A_ArticleIdent (ArticleCode, ArticleDesc) Values (9441, N'شارژ تنخواه گردان')")
+        Dim No = 0
+        FromMali(Sub(F)
+            F.TempDocNo.Text = "جديد"
+            Assert.Empty(Shown(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter))))
+            F.DocDesc.Text = "انتقال وجه به تنخواه"
+            For Each C In {Tuple.Create(1, 1, "11191"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 7, "250000"),
+                           Tuple.Create(2, 1, "11192"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "از صندوق"), Tuple.Create(2, 8, "200000")}
+                Assert.Empty(Shown(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+            Next
+            Assert.Equal("تنخواه گردان آزمون", F.fgList.TextMatrix(1, 2))
+            ' F2 in the article cell opens the standard articles; the user takes one.
+            F.fgList.Select(1, 6)
+            Assert.True(F.fgList.StartEditing(1, 6))
+            Assert.Empty(Dialogs.Answering(Of RP.frmArticleHelp)(Sub() Members.Invoke(F, "fgList_KeyUpEdit", F.fgList, New C1.Win.C1FlexGrid.KeyEditEventArgs(1, 6, Keys.F2)),
+                Sub(H)
+                    H.dgArticle.Row = Enumerable.Range(1, H.dgArticle.Rows - 1).Single(Function(R) H.dgArticle.TextMatrix(R, 0) = "شارژ تنخواه گردان")
+                    H.dgArticle.Col = 0
+                    H.cmdOk.PerformClick()
+                End Sub))
+            Assert.Equal("شارژ تنخواه گردان", F.fgList.TextMatrix(1, 6))
+            Assert.Equal({" سند بالانس نيست"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Empty(Shown(Sub() Typed(F.fgList, 2, 8, "250000")))
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            No = CInt(F.TempDocNo.Text)
+        End Sub)
+        Assert.Equal("11191:1001:250000:0 11192:1001:0:250000", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By DebtPrice Desc").Rows.Cast(Of DataRow).
+                                                                                 Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
+        Assert.Equal("انتقال وجه به تنخواه", CStr(TestDb.Scalar("Select DocDesc From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
+    End Sub
+
+    <Fact>
+    Public Sub ArticleSearchFromTheSubsidiaryBalanceFindsTheReceiptsLineAndOpensItsVoucher()
+        Seeded()
+        Dim DocNo = 0
+        FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 330000
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 330000, "بابت قرارداد 9451")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            DocNo = CInt(F.TempDocNo.Text)
+        End Sub)
+        Dim Found As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Boxes = Dialogs.Answering(Of Form)(Sub() Call New Mali.frmAstOverView().outcall("1405", "1405/01/01", "1405/12/29", 113, "حسابهاي دريافتني"),
+                           Sub(D)
+                               If TypeOf D Is Mali.frmAstOverView Then
+                                   ' Clicked after this tick returns, so the search dialog it opens is answered in turn.
+                                   D.BeginInvoke(Sub()
+                                                     CType(D, Mali.frmAstOverView).Cmdsearch.PerformClick()
+                                                     D.Close()
+                                                 End Sub)
+                               ElseIf TypeOf D Is RP.frmSearchDocument Then
+                                   Dim S = CType(D, RP.frmSearchDocument)
+                                   S.Article.Text = "قرارداد 9451"
+                                   Members.Invoke(S, "Value_KeyDown", S.Value, New KeyEventArgs(Keys.Enter))
+                                   Found.Add(S.ArticleDesc.Text)
+                                   S.BeginInvoke(Sub()
+                                                     Try
+                                                         S.cmdShowDoc.PerformClick()
+                                                         Dim V = Application.OpenForms.OfType(Of RP.frmDocumentRecodring).Single
+                                                         Found.Add(V.TempDocNo.Text & ":" & String.Join(",", Enumerable.Range(1, V.fgList.Rows - 1).Select(Function(R) V.fgList.TextMatrix(R, 1) & "/" & V.fgList.TextMatrix(R, 6))))
+                                                         V.Close()
+                                                     Catch Ex As Exception
+                                                         Found.Add(Ex.ToString)
+                                                     Finally
+                                                         S.Close()
+                                                     End Try
+                                                 End Sub)
+                               End If
+                           End Sub)
+                       Assert.Empty(Boxes)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal(2, Found.Count)
+        Assert.Equal("بابت قرارداد 9451", Found(0))
+        Assert.StartsWith(DocNo & ":11101/", Found(1))
+        Assert.EndsWith(",11301/بابت قرارداد 9451", Found(1))
+    End Sub
+
+    <Fact>
+    Public Sub OverdueInvoiceIsListedAndPutInATypeGroup()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 Delete From TypeGroups Where TGCode = 9461 Delete From TypeGroupsAccess Where TGCode = 9461 " &
+                        "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0) " &
+                        "Insert Into TypeGroups (TGCode, TGName) Values (9461, N'پيگيري حقوقي') Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (4, 12, 9461)")
+        FromRibbon("تغییر وضعیت فاکتورها", 0, Sub(G)
+            Dim F = CType(G, RP.frmFactsStatus)
+            Assert.Empty(Shown(Sub() F.CmdRet.PerformClick()))
+            Dim R = Enumerable.Range(1, F.FgList.Rows - 1).Single(Function(I) F.FgList.TextMatrix(I, 1) = "9461")
+            Assert.Equal("900000", F.FgList.TextMatrix(R, 9))
+            Typed(F.FgList, R, 14, "9461   پيگيري حقوقي")
+            Assert.Equal({"تغييرات ثبت شد"}, Shown(Sub() F.CmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal(9461, CInt(TestDb.Scalar("Select TGCode From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461")))
+    End Sub
+
+    Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = "صدور سند")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Check(CType(M.MdiChildren.Single, RP.frmDocumentRecodring))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
 End Class
