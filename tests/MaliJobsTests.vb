@@ -191,4 +191,46 @@ Public Class MaliJobsTests
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
+    ' Two balanced vouchers of 1405/02/10-11 of our own numbers (sales on credit to 1001, then cash received), as the voucher screen saves them.
+    Private Shared Sub TwoVouchers()
+        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942 " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, N'فروش نسيه', 20130, N'1405/02/10', 20, 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9942, N'وصول', 20131, N'1405/02/11', 20, 1) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 11301, 1001, N'فروش', 12000000, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 61101, 1001, N'فروش', 0, 12000000) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11101, 1001, N'وصول', 5000000, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11301, 1001, N'وصول', 0, 5000000)"))
+    End Sub
+
+    Private Shared Sub NoVouchers()
+        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942"))
+    End Sub
+
+    ' The journal of 1405/02/10-11 lists the four lines voucher by voucher with their sums (a start after the end is refused); the voucher button opens the focused line's voucher.
+    <Fact>
+    Public Sub JournalListsTheLinesAndOpensTheVoucher()
+        TwoVouchers()
+        Try
+            FromRibbon("مشاهده دفتر روزنامه", Sub(F)
+                Dim J = CType(F, Mali.frmObsrvIntDaily)
+                J.FinancYear.Text = "1405" : J.SDocDate.Text = "/02/11" : J.EDocDate.Text = "/02/10"
+                Assert.Equal({"تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد"}, Yes(Sub() Key(J.EDocDate, Keys.Return)))
+                J.SDocDate.Text = "/02/10" : J.EDocDate.Text = "/02/11"
+                Assert.Empty(Yes(Sub() Key(J.EDocDate, Keys.Return)))
+                Assert.Equal({"9941 11301 12000000 0", "9941 61101 0 12000000", "9942 11101 5000000 0", "9942 11301 0 5000000"},
+                             J.adcIntDailySource.Cast(Of Object).Select(Function(R) CStr(R("DocNo") & " " & R("AccCode") & " " & Val(CStr(R("DebtPrice"))) & " " & Val(CStr(R("CredPrice"))))).ToArray())
+                Assert.Equal({17000000.0, 17000000.0}, {Val(J.SumDebt.Text.Replace(",", "")), Val(J.SumCred.Text.Replace(",", ""))})
+                J.adcIntDailySource.Position = 2
+                Yes(Sub() J.cmdShowDoc.PerformClick())
+                Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmDocumentRecodring")
+                Try
+                    Assert.Equal("9942", V.Controls.Find("TempDocNo", True).Single.Text)
+                Finally
+                    V.Close()
+                End Try
+            End Sub)
+        Finally
+            NoVouchers()
+        End Try
+    End Sub
 End Class

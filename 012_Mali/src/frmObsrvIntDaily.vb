@@ -137,9 +137,9 @@ Friend Class frmObsrvIntDaily
                 SumDebt.Text = CStr(CDbl(SumDebt.Text) + Val(adcTemp.Item("DebtPrice")))
                 SumCred.Text = CStr(CDbl(SumCred.Text) + Val(adcTemp.Item("CredPrice")))
             Loop
-            ' A new reader is needed because adcTemp has already been read to the end and a
-            ' DataTableReader cannot rewind.
-            adcIntDailySource.DataSource = New System.Data.DataTableReader(dtDaily)
+            ' The table itself is bound: adcTemp has been read to the end, and Mono's BindingSource
+            ' lists no rows from a fresh DataTableReader.
+            adcIntDailySource.DataSource = dtDaily
             Me.DailyGrid.DataSource = Me.adcIntDailySource
             Me.DailyGrid.Focus()
             Me.Cursor = Cursors.Default
