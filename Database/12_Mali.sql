@@ -312,6 +312,16 @@ END
 IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo)
     DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
 GO
+-- Detail accounts with their class and approval flag, as frmOkDetail lists them.
+CREATE VIEW a_vwdetailident
+AS
+SELECT D.DetailAccCode, D.DetailAccDesc, D.DetailClass, D.GroupId, ISNULL(D.OkFlag, 0) AS OkFlag FROM A_DetailAccIdent D
+GO
+-- A detail account renumbered from frmChangeDetailCodeForOK: the code everywhere it is kept, as CodeChange does it.
+CREATE PROCEDURE A_ChangeDetailCode @Old int, @New int
+AS
+EXEC CodeChange @Old, @New, 1
+GO
 -- Where posting to the legal books starts: the first voucher of the year that has no permanent number yet.
 CREATE PROCEDURE A_MaxAlDocNo @FinancYear nvarchar(4)
 AS

@@ -152,14 +152,15 @@ BEGIN
         RAISERROR (N'كد جديد قبلا تعريف شده است', 16, 1)
         RETURN
     END
-    SELECT c.TABLE_NAME INTO #CodeTables FROM INFORMATION_SCHEMA.COLUMNS c JOIN INFORMATION_SCHEMA.TABLES t ON t.TABLE_NAME = c.TABLE_NAME
-    WHERE c.COLUMN_NAME = @Col AND t.TABLE_TYPE = 'BASE TABLE'
+    -- A detail account is also kept as DetailAccCode (its own row and the voucher lines), DetailAccCode2/3 and DetailCode1/2.
+    SELECT c.TABLE_NAME, c.COLUMN_NAME INTO #CodeTables FROM INFORMATION_SCHEMA.COLUMNS c JOIN INFORMATION_SCHEMA.TABLES t ON t.TABLE_NAME = c.TABLE_NAME
+    WHERE (c.COLUMN_NAME = @Col OR (@Mode = 1 AND c.COLUMN_NAME IN ('DetailAccCode', 'DetailAccCode2', 'DetailAccCode3', 'DetailCode1', 'DetailCode2'))) AND t.TABLE_TYPE = 'BASE TABLE'
     WHILE EXISTS (SELECT * FROM #CodeTables)
     BEGIN
-        SELECT TOP 1 @Tab = TABLE_NAME FROM #CodeTables
+        SELECT TOP 1 @Tab = TABLE_NAME, @Col = COLUMN_NAME FROM #CodeTables
         SET @Sql = 'UPDATE [' + @Tab + '] SET [' + @Col + '] = @N WHERE [' + @Col + '] = @O'
         EXEC sp_executesql @Sql, N'@N nvarchar(30), @O nvarchar(30)', @New, @Old
-        DELETE FROM #CodeTables WHERE TABLE_NAME = @Tab
+        DELETE FROM #CodeTables WHERE TABLE_NAME = @Tab AND COLUMN_NAME = @Col
     END
     DROP TABLE #CodeTables
 END

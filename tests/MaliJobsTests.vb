@@ -233,4 +233,57 @@ Public Class MaliJobsTests
             NoVouchers()
         End Try
     End Sub
+    ' Detail approval: the unapproved accounts of class 1 list 7701, ticking it approves it (then it is listed as approved); the toolbar's code change
+    ' renumbers it to 7702 with its voucher line; the ribbon's code change refuses a code that does not exist and brings it back to 7701.
+    <Fact>
+    Public Sub DetailApprovedAndItsCodeChanged()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702) Exec A_spDeleteDoc N'1405', 9951 " &
+                   "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (7701, N'انبار فرعي', 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9951, N'انتقال', 20140, N'1405/02/20', 20, 1) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 7701, N'انتقال', 100, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 1001, N'انتقال', 0, 100)"))
+        Dim Codes = Function() As String
+                        Dim R As String = Nothing
+                        Ui.Run(Sub() R = CStr(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7701") & " " & TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7702") & " " &
+                                              TestDb.Scalar("Select Sum(DetailAccCode) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9951")))
+                        Return R
+                    End Function
+        Try
+            FromRibbon("تاييد حساب تفصيل", Sub(F)
+                Dim O = CType(F, Mali.frmOkDetail)
+                O.DataCombo1.SelectedValue = 1 : O.OkFlag(1).Checked = True
+                O.cmdok.PerformClick()
+                Dim Row = Enumerable.Range(1, O.fgList.Rows - 1).Single(Function(R) O.fgList.TextMatrix(R, 1) = "7701")
+                Assert.Equal("انبار فرعي", O.fgList.TextMatrix(Row, 2))
+                O.fgList.Select(Row, 6)
+                Assert.Empty(Yes(Sub() Key(O.fgList, Keys.Space)))
+                Assert.True(CBool(TestDb.Scalar("Select OkFlag From A_DetailAccIdent Where DetailAccCode = 7701")))
+                O.cmdok.PerformClick()
+                Assert.DoesNotContain("7701", Enumerable.Range(1, O.fgList.Rows - 1).Select(Function(R) O.fgList.TextMatrix(R, 1)))
+                O.OkFlag(0).Checked = True : O.cmdok.PerformClick()
+                Row = Enumerable.Range(1, O.fgList.Rows - 1).Single(Function(R) O.fgList.TextMatrix(R, 1) = "7701")
+                O.fgList.Select(Row, 1)
+                O._Toolbar1_Button3.PerformClick()
+                Dim C = Application.OpenForms.OfType(Of Mali.frmChangeDetailCodeForOK).Single
+                Try
+                    Assert.Equal("7701", C.currentDetailCode.Text)
+                    C.newDetailCode.Text = "7702"
+                    Assert.Equal({"جايگزيني انجام شد"}, Yes(Sub() C.replace_Renamed.PerformClick()))
+                Finally
+                    C.Close()
+                End Try
+            End Sub)
+            Assert.Equal("0 1 8703", Codes())
+            FromRibbon("تغيير كد تفصيل", Sub(F)
+                Dim C = CType(F, Mali.frmChangeDetailCode)
+                C.currentDetailCode.Text = "7701" : C.newDetailCode.Text = "7703"
+                Assert.Equal({"كد فعلي وجود ندارد"}, Yes(Sub() C.replace_Renamed.PerformClick()))
+                C.currentDetailCode.Text = "7702" : C.newDetailCode.Text = "7701"
+                Assert.Equal({"جايگزيني انجام شد"}, Yes(Sub() C.replace_Renamed.PerformClick()))
+            End Sub)
+            Assert.Equal("1 0 8702", Codes())
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9951 Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+        End Try
+    End Sub
 End Class
