@@ -312,6 +312,32 @@ END
 IF NOT EXISTS (SELECT 1 FROM A_AccDocItems WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo)
     DELETE FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @TempDocNo
 GO
+-- The balances of the detail-class drill-down (frmDetClasOverView, frmDetTarazView, frmAstTarazView) over the vouchers dated @SDate..@EDate
+-- (@DocType -1 every voucher, otherwise the permanent ones): per detail class, per detail account of one class, per subsidiary account of one detail account.
+CREATE PROCEDURE A_DetailClassTot @SDate int, @EDate int, @DocType int
+AS
+SELECT C.ClassCode, C.ClassDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
+    CASE WHEN SUM(V.DebtPrice - V.CredPrice) > 0 THEN SUM(V.DebtPrice - V.CredPrice) ELSE 0 END AS RemainDebt, CASE WHEN SUM(V.DebtPrice - V.CredPrice) < 0 THEN SUM(V.CredPrice - V.DebtPrice) ELSE 0 END AS RemainCred
+FROM A_vwAccItems V INNER JOIN A_DetailAccIdent D ON D.DetailAccCode = V.DetailAccCode INNER JOIN A_DetailClass C ON C.ClassCode = D.DetailClass
+WHERE V.DocDate BETWEEN @SDate AND @EDate AND (@DocType = -1 OR V.AlDocNo > 0)
+GROUP BY C.ClassCode, C.ClassDesc ORDER BY C.ClassCode
+GO
+CREATE PROCEDURE A_TarazTafsilview @SDate int, @EDate int, @ClassCode int
+AS
+SELECT D.DetailAccCode AS AccCode, D.DetailAccDesc AS AccDesc, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
+    CASE WHEN SUM(V.DebtPrice - V.CredPrice) > 0 THEN SUM(V.DebtPrice - V.CredPrice) ELSE 0 END AS RemainDebt, CASE WHEN SUM(V.DebtPrice - V.CredPrice) < 0 THEN SUM(V.CredPrice - V.DebtPrice) ELSE 0 END AS RemainCred
+FROM A_vwAccItems V INNER JOIN A_DetailAccIdent D ON D.DetailAccCode = V.DetailAccCode
+WHERE V.DocDate BETWEEN @SDate AND @EDate AND D.DetailClass = @ClassCode
+GROUP BY D.DetailAccCode, D.DetailAccDesc ORDER BY D.DetailAccCode
+GO
+CREATE PROCEDURE A_AstTarazShow @SDate int, @EDate int, @DetailAccCode int
+AS
+SELECT A.AstAccCode AS AccCode, A.AstAccDesc AS AccDesc, ISNULL(A.AccCondition, 1) AS AccCondition, SUM(V.DebtPrice) AS DebtPrice, SUM(V.CredPrice) AS CredPrice,
+    CASE WHEN SUM(V.DebtPrice - V.CredPrice) > 0 THEN SUM(V.DebtPrice - V.CredPrice) ELSE 0 END AS RemainDebt, CASE WHEN SUM(V.DebtPrice - V.CredPrice) < 0 THEN SUM(V.CredPrice - V.DebtPrice) ELSE 0 END AS RemainCred
+FROM A_vwAccItems V INNER JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
+WHERE V.DocDate BETWEEN @SDate AND @EDate AND V.DetailAccCode = @DetailAccCode
+GROUP BY A.AstAccCode, A.AstAccDesc, A.AccCondition ORDER BY A.AstAccCode
+GO
 -- Detail accounts with their class and approval flag, as frmOkDetail lists them.
 CREATE VIEW a_vwdetailident
 AS

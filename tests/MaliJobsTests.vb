@@ -191,11 +191,11 @@ Public Class MaliJobsTests
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
-    ' Two balanced vouchers of 1405/02/10-11 of our own numbers (sales on credit to 1001, then cash received), as the voucher screen saves them.
+    ' Two balanced vouchers of 1405/02/10-11 of our own numbers (sales on credit to 1001, then cash received), posted to the books under the same numbers.
     Private Shared Sub TwoVouchers()
         Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942 " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, N'فروش نسيه', 20130, N'1405/02/10', 20, 1) " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9942, N'وصول', 20131, N'1405/02/11', 20, 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, 9941, N'فروش نسيه', 20130, N'1405/02/10', 20, 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9942, 9942, N'وصول', 20131, N'1405/02/11', 20, 1) " &
                    "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 11301, 1001, N'فروش', 12000000, 0) " &
                    "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 61101, 1001, N'فروش', 0, 12000000) " &
                    "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11101, 1001, N'وصول', 5000000, 0) " &
@@ -284,6 +284,52 @@ Public Class MaliJobsTests
             Assert.Equal("1 0 8702", Codes())
         Finally
             Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9951 Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+        End Try
+    End Sub
+    ' The rows of a grid, its cells of the given columns joined by spaces.
+    Private Shared Function Rows(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal ParamArray Cols As Integer()) As String()
+        Return Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Select(Function(R) String.Join(" ", Cols.Select(Function(C) G.TextMatrix(R, C)))).ToArray()
+    End Function
+
+    ' The detail-class balance of 1405/02/10-11 and its drill-down: class 1, its detail 1001, the subsidiary accounts of 1001, the detail ledger of 11301/1001.
+    <Fact>
+    Public Sub DetailClassBalanceDrillsDownToTheDetailLedger()
+        TwoVouchers()
+        Try
+            FromRibbon("تراز طبقه تفصيل", Sub(F)
+                Dim O = CType(F, Mali.frmDetClasOverView)
+                O.SDocDate.Text = "1405/02/10" : O.EDocDate.Text = "1405/02/11"
+                Assert.Empty(Yes(Sub() Key(O.EDocDate, Keys.Return)))
+                Assert.Equal({"1 انبارها 17000000 17000000 0 0"}, Rows(O.dgBallance, 0, 1, 2, 3, 4, 5))
+                Dim Seen As New List(Of String)
+                ' Each dialog's button opens the next dialog modally: it is clicked after the answer returns, and the dialog closed when its child is.
+                Dim Texts = Dialogs.Answering(Of Form)(Sub() O.Book.PerformClick(),
+                    Sub(D)
+                        If TypeOf D Is Mali.frmDetTarazView Then
+                            Dim T = CType(D, Mali.frmDetTarazView)
+                            Seen.AddRange(Rows(T.dgBallance, 0, 2, 3))
+                            D.BeginInvoke(Sub()
+                                              T.ObservIntDetail.PerformClick()
+                                              D.Close()
+                                          End Sub)
+                        ElseIf TypeOf D Is Mali.frmAstTarazView Then
+                            Dim A = CType(D, Mali.frmAstTarazView)
+                            Seen.AddRange(Rows(A.dgBallance, 0, 2, 3))
+                            A.adcAstSource.Position = Array.IndexOf(Rows(A.dgBallance, 0), "11301")
+                            D.BeginInvoke(Sub()
+                                              A.cmdIntAst.PerformClick()
+                                              D.Close()
+                                          End Sub)
+                        ElseIf TypeOf D Is Mali.frmObsrvIntDetail Then
+                            Seen.AddRange(Rows(CType(D, Mali.frmObsrvIntDetail).DetailGrid, 0, 3, 4))
+                            D.Close()
+                        End If
+                    End Sub)
+                Assert.Empty(Texts)
+                Assert.Equal({"1001 17000000 17000000", "11101 5000000 0", "11301 12000000 5000000", "61101 0 12000000", "9941 12000000 0", "9942 0 5000000"}, Seen.ToArray())
+            End Sub)
+        Finally
+            NoVouchers()
         End Try
     End Sub
 End Class

@@ -63,13 +63,13 @@ Friend Class frmAstTarazView
     Private Sub cmdIntAst_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdIntAst.Click
         If adcAstSource.IsBindingSuspended = True Then Exit Sub
         If adcAstSource.Count <= 0 Then Exit Sub
-        If adcAstSource.Position <= 0 Then Exit Sub
+        If adcAstSource.Position < 0 Then Exit Sub
 
         Cursor = Cursors.WaitCursor
 
         Dim tmpfrm As New frmObsrvIntDetail()
         With tmpfrm
-            .outcall(Strings.Left(Trim(SDocDate.Text), 4), SDocDate.Text, EDocDate.Text, adcAstSource(0)("AccCode"), txtDetailAccCode.Text, .DocType, "0", "999999")
+            .outcall(Strings.Left(Trim(SDocDate.Text), 4), SDocDate.Text, EDocDate.Text, adcAstSource.Current("AccCode"), txtDetailAccCode.Text, .DocType, "0", "999999")
         End With
         Cursor = Cursors.Default
 
@@ -140,7 +140,8 @@ Friend Class frmAstTarazView
         myTable = myTable & Str(JMPUB.DateConvert.DtoN(SDocDate.Text)) & " , " & Str(JMPUB.DateConvert.DtoN(EDocDate.Text))
         myTable = myTable & " , " & Str(Val(txtDetailAccCode.Text))
 
-        dReader = New DataTableReader(JMPUB.SQLLib.SelectX(myTable))
+        Dim dtAst As DataTable = JMPUB.SQLLib.SelectX(myTable)
+        dReader = New DataTableReader(dtAst)
         ' When no rows come back, the totals, the balance side and the grid keep the values from
         ' the previous query.
         If Not dReader.HasRows Then
@@ -166,9 +167,8 @@ Friend Class frmAstTarazView
         Else
             RS.Text = "بد"
         End If
-        dReader.GetEnumerator.Reset()
-
-        adcAstSource.DataSource = dReader
+        ' The table is bound: the reader has been read to the end by the totals.
+        adcAstSource.DataSource = dtAst
         dgBallance.Focus()
     End Sub
     Private Sub txtFind_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFind.TextChanged

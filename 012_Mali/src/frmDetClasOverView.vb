@@ -14,8 +14,7 @@ Partial Friend Class frmDetClasOverView
 	Private Sub Book_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Book.Click
 		If adcTotalSource.Count > 0 Then
 			Dim OutFrm As New frmDetTarazView
-			' Always passes the first row of the source, not the grid's current row.
-			OutFrm.outcall(SDocDate.Text, EDocDate.Text, adcTotalSource.Item(0)("ClassCode"), adcTotalSource.Item(0)("ClassDesc"))
+			OutFrm.outcall(SDocDate.Text, EDocDate.Text, adcTotalSource.Current("ClassCode"), adcTotalSource.Current("ClassDesc"))
 			System.Windows.Forms.Application.DoEvents()
 		End If
 	End Sub
@@ -232,7 +231,8 @@ Partial Friend Class frmDetClasOverView
                             ' adds spaces between the procedure's arguments.
                             SQLDate = SQLDate & VB.Str(SDocDate1) & " , " & VB.Str(EDocDate1) & " , " & DocType
                             System.Windows.Forms.Application.DoEvents()
-                            Dim adcTotaltmp As New System.Data.DataTableReader(JMPUB.SQLLib.SelectX(SQLDate, Nothing, "", True, 0, 200, False, False, 3600))
+                            Dim dtTotal As DataTable = JMPUB.SQLLib.SelectX(SQLDate, Nothing, "", True, 0, 200, False, False, 3600)
+                            Dim adcTotaltmp As New System.Data.DataTableReader(dtTotal)
                             ' With no rows the grid is still rebound to the empty reader so it
                             ' clears, but the total boxes keep whatever the last load left in
                             ' them.
@@ -261,7 +261,8 @@ Partial Friend Class frmDetClasOverView
                             Else
                                 RS.Text = "بد"
                             End If
-                            adcTotalSource.DataSource = adcTotaltmp
+                            ' The table is bound: the reader has been read to the end by the totals.
+                            adcTotalSource.DataSource = dtTotal
                             dgBallance.Focus()
 
                         End If

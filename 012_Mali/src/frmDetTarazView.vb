@@ -90,7 +90,7 @@ Friend Class frmDetTarazView
         If Me.adcAstSource.IsBindingSuspended Then Return
         If (Not Me.adcAstSource.Count > 0) Then Return
         Dim frm As New frmAstTarazView
-        frm.outcall(Me.SDocDate.Text, Me.EDocDate.Text, Me.adcAstSource(0)("AccCode"), Me.adcAstSource(0)("AccDesc"))
+        frm.outcall(Me.SDocDate.Text, Me.EDocDate.Text, Me.adcAstSource.Current("AccCode"), Me.adcAstSource.Current("AccDesc"))
         System.Windows.Forms.Application.DoEvents()
     End Sub
     Private Sub ObservIntDetail_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ObservIntDetail.Enter
@@ -110,7 +110,8 @@ Friend Class frmDetTarazView
         ' Val reads only the leading number in the text, and CLng turns it into a whole number for
         ' the procedure argument.
         curSQLCmnd = curSQLCmnd & " , " & CStr(CLng(Val(Me.txtclassCode.Text)))
-        dr = New System.Data.DataTableReader(SQLLib.SelectX(curSQLCmnd))
+        Dim dtAst As DataTable = SQLLib.SelectX(curSQLCmnd)
+        dr = New System.Data.DataTableReader(dtAst)
         If Not dr.HasRows Then
             Me.adcAstSource.DataSource = dr
             Dim msgp As String = "گردش براي اين حساب موجود نيست"
@@ -136,7 +137,8 @@ Friend Class frmDetTarazView
                 Me.RS.Text = "بس"
             Else : Me.RS.Text = "بد"
             End If
-            Me.adcAstSource.DataSource = dr
+            ' The table is bound: the reader has been read to the end by the totals.
+            Me.adcAstSource.DataSource = dtAst
             Me.dgBallance.Focus()
         End With
     End Sub
