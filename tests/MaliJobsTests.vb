@@ -191,4 +191,145 @@ Public Class MaliJobsTests
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
+    ' Two balanced vouchers of 1405/02/10-11 of our own numbers (sales on credit to 1001, then cash received), posted to the books under the same numbers.
+    Private Shared Sub TwoVouchers()
+        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942 " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, 9941, N'فروش نسيه', 20130, N'1405/02/10', 20, 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9942, 9942, N'وصول', 20131, N'1405/02/11', 20, 1) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 11301, 1001, N'فروش', 12000000, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 61101, 1001, N'فروش', 0, 12000000) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11101, 1001, N'وصول', 5000000, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11301, 1001, N'وصول', 0, 5000000)"))
+    End Sub
+
+    Private Shared Sub NoVouchers()
+        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942"))
+    End Sub
+
+    ' The journal of 1405/02/10-11 lists the four lines voucher by voucher with their sums (a start after the end is refused); the voucher button opens the focused line's voucher.
+    <Fact>
+    Public Sub JournalListsTheLinesAndOpensTheVoucher()
+        TwoVouchers()
+        Try
+            FromRibbon("مشاهده دفتر روزنامه", Sub(F)
+                Dim J = CType(F, Mali.frmObsrvIntDaily)
+                J.FinancYear.Text = "1405" : J.SDocDate.Text = "/02/11" : J.EDocDate.Text = "/02/10"
+                Assert.Equal({"تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد"}, Yes(Sub() Key(J.EDocDate, Keys.Return)))
+                J.SDocDate.Text = "/02/10" : J.EDocDate.Text = "/02/11"
+                Assert.Empty(Yes(Sub() Key(J.EDocDate, Keys.Return)))
+                Assert.Equal({"9941 11301 12000000 0", "9941 61101 0 12000000", "9942 11101 5000000 0", "9942 11301 0 5000000"},
+                             J.adcIntDailySource.Cast(Of Object).Select(Function(R) CStr(R("DocNo") & " " & R("AccCode") & " " & Val(CStr(R("DebtPrice"))) & " " & Val(CStr(R("CredPrice"))))).ToArray())
+                Assert.Equal({17000000.0, 17000000.0}, {Val(J.SumDebt.Text.Replace(",", "")), Val(J.SumCred.Text.Replace(",", ""))})
+                J.adcIntDailySource.Position = 2
+                Yes(Sub() J.cmdShowDoc.PerformClick())
+                Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmDocumentRecodring")
+                Try
+                    Assert.Equal("9942", V.Controls.Find("TempDocNo", True).Single.Text)
+                Finally
+                    V.Close()
+                End Try
+            End Sub)
+        Finally
+            NoVouchers()
+        End Try
+    End Sub
+    ' Detail approval: the unapproved accounts of class 1 list 7701, ticking it approves it (then it is listed as approved); the toolbar's code change
+    ' renumbers it to 7702 with its voucher line; the ribbon's code change refuses a code that does not exist and brings it back to 7701.
+    <Fact>
+    Public Sub DetailApprovedAndItsCodeChanged()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702) Exec A_spDeleteDoc N'1405', 9951 " &
+                   "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (7701, N'انبار فرعي', 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9951, N'انتقال', 20140, N'1405/02/20', 20, 1) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 7701, N'انتقال', 100, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 1001, N'انتقال', 0, 100)"))
+        Dim Codes = Function() As String
+                        Dim R As String = Nothing
+                        Ui.Run(Sub() R = CStr(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7701") & " " & TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7702") & " " &
+                                              TestDb.Scalar("Select Sum(DetailAccCode) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9951")))
+                        Return R
+                    End Function
+        Try
+            FromRibbon("تاييد حساب تفصيل", Sub(F)
+                Dim O = CType(F, Mali.frmOkDetail)
+                O.DataCombo1.SelectedValue = 1 : O.OkFlag(1).Checked = True
+                O.cmdok.PerformClick()
+                Dim Row = Enumerable.Range(1, O.fgList.Rows - 1).Single(Function(R) O.fgList.TextMatrix(R, 1) = "7701")
+                Assert.Equal("انبار فرعي", O.fgList.TextMatrix(Row, 2))
+                O.fgList.Select(Row, 6)
+                Assert.Empty(Yes(Sub() Key(O.fgList, Keys.Space)))
+                Assert.True(CBool(TestDb.Scalar("Select OkFlag From A_DetailAccIdent Where DetailAccCode = 7701")))
+                O.cmdok.PerformClick()
+                Assert.DoesNotContain("7701", Enumerable.Range(1, O.fgList.Rows - 1).Select(Function(R) O.fgList.TextMatrix(R, 1)))
+                O.OkFlag(0).Checked = True : O.cmdok.PerformClick()
+                Row = Enumerable.Range(1, O.fgList.Rows - 1).Single(Function(R) O.fgList.TextMatrix(R, 1) = "7701")
+                O.fgList.Select(Row, 1)
+                O._Toolbar1_Button3.PerformClick()
+                Dim C = Application.OpenForms.OfType(Of Mali.frmChangeDetailCodeForOK).Single
+                Try
+                    Assert.Equal("7701", C.currentDetailCode.Text)
+                    C.newDetailCode.Text = "7702"
+                    Assert.Equal({"جايگزيني انجام شد"}, Yes(Sub() C.replace_Renamed.PerformClick()))
+                Finally
+                    C.Close()
+                End Try
+            End Sub)
+            Assert.Equal("0 1 8703", Codes())
+            FromRibbon("تغيير كد تفصيل", Sub(F)
+                Dim C = CType(F, Mali.frmChangeDetailCode)
+                C.currentDetailCode.Text = "7701" : C.newDetailCode.Text = "7703"
+                Assert.Equal({"كد فعلي وجود ندارد"}, Yes(Sub() C.replace_Renamed.PerformClick()))
+                C.currentDetailCode.Text = "7702" : C.newDetailCode.Text = "7701"
+                Assert.Equal({"جايگزيني انجام شد"}, Yes(Sub() C.replace_Renamed.PerformClick()))
+            End Sub)
+            Assert.Equal("1 0 8702", Codes())
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9951 Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+        End Try
+    End Sub
+    ' The rows of a grid, its cells of the given columns joined by spaces.
+    Private Shared Function Rows(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal ParamArray Cols As Integer()) As String()
+        Return Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Select(Function(R) String.Join(" ", Cols.Select(Function(C) G.TextMatrix(R, C)))).ToArray()
+    End Function
+
+    ' The detail-class balance of 1405/02/10-11 and its drill-down: class 1, its detail 1001, the subsidiary accounts of 1001, the detail ledger of 11301/1001.
+    <Fact>
+    Public Sub DetailClassBalanceDrillsDownToTheDetailLedger()
+        TwoVouchers()
+        Try
+            FromRibbon("تراز طبقه تفصيل", Sub(F)
+                Dim O = CType(F, Mali.frmDetClasOverView)
+                O.SDocDate.Text = "1405/02/10" : O.EDocDate.Text = "1405/02/11"
+                Assert.Empty(Yes(Sub() Key(O.EDocDate, Keys.Return)))
+                Assert.Equal({"1 انبارها 17000000 17000000 0 0"}, Rows(O.dgBallance, 0, 1, 2, 3, 4, 5))
+                Dim Seen As New List(Of String)
+                ' Each dialog's button opens the next dialog modally: it is clicked after the answer returns, and the dialog closed when its child is.
+                Dim Texts = Dialogs.Answering(Of Form)(Sub() O.Book.PerformClick(),
+                    Sub(D)
+                        If TypeOf D Is Mali.frmDetTarazView Then
+                            Dim T = CType(D, Mali.frmDetTarazView)
+                            Seen.AddRange(Rows(T.dgBallance, 0, 2, 3))
+                            D.BeginInvoke(Sub()
+                                              T.ObservIntDetail.PerformClick()
+                                              D.Close()
+                                          End Sub)
+                        ElseIf TypeOf D Is Mali.frmAstTarazView Then
+                            Dim A = CType(D, Mali.frmAstTarazView)
+                            Seen.AddRange(Rows(A.dgBallance, 0, 2, 3))
+                            A.adcAstSource.Position = Array.IndexOf(Rows(A.dgBallance, 0), "11301")
+                            D.BeginInvoke(Sub()
+                                              A.cmdIntAst.PerformClick()
+                                              D.Close()
+                                          End Sub)
+                        ElseIf TypeOf D Is Mali.frmObsrvIntDetail Then
+                            Seen.AddRange(Rows(CType(D, Mali.frmObsrvIntDetail).DetailGrid, 0, 3, 4))
+                            D.Close()
+                        End If
+                    End Sub)
+                Assert.Empty(Texts)
+                Assert.Equal({"1001 17000000 17000000", "11101 5000000 0", "11301 12000000 5000000", "61101 0 12000000", "9941 12000000 0", "9942 0 5000000"}, Seen.ToArray())
+            End Sub)
+        Finally
+            NoVouchers()
+        End Try
+    End Sub
 End Class
