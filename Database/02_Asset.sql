@@ -82,6 +82,12 @@ CREATE TABLE A_Arz (
 GO
 INSERT INTO As_BaseDefaultNO (firstNO, CaptionStatusUse, CaptionStatusUnUse, Percentunuse, Percentdispose) VALUES ('1', N'در حال استفاده', N'بلا استفاده', 0, 0)
 GO
+-- The use states the depreciation reads by As_BaseDefaultNO's captions (frmBaseInfo keeps the first two), and the cost centres, which no screen adds.
+INSERT INTO As_BaseSyqk (syqk) VALUES (N'در حال استفاده')
+INSERT INTO As_BaseSyqk (syqk) VALUES (N'بلا استفاده')
+INSERT INTO As_BaseSybm (sybm) VALUES (N'اداري')
+INSERT INTO As_BaseSybm (sybm) VALUES (N'توليد')
+GO
 INSERT INTO As_BaseQlfs (qlfs) VALUES (N'فروش')
 INSERT INTO As_BaseQlfs (qlfs) VALUES (N'اسقاط')
 GO

@@ -54,6 +54,9 @@ CREATE TABLE I_GoodCategoryClass (
     Classname nvarchar(100) NOT NULL
 )
 GO
+-- Class 4: the fixed assets' goods (002_Asset lists their names from the categories of this class); no screen adds a class.
+INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (4, N'اموال و دارايي ثابت')
+GO
 -- A good's feature values (Spec1..15 by its category's SpecDesc flags) and its extra numbers, date and texts (frmGood).
 CREATE TABLE GoodCompInfo (
     GoodCode nvarchar(30) NOT NULL PRIMARY KEY,

@@ -1,0 +1,160 @@
+Imports JMPUB
+Imports Xunit
+
+' 002_Asset from the ribbon's "اموال" tab: base lists and classes, an asset registered, repaired and disposed of with their vouchers, depreciation saved and reversed.
+Public Class AssetJobsTests
+    ' Accounts of the test class (a user opens them in 012's account screens) and a goods category of class 4 (013 frmCategory).
+    Public Sub New()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   For Each A In {"12101 اموال", "12201 استهلاك انباشته", "81201 هزينه استهلاك", "12301 الحاق اموال", "61201 فروش اموال", "81301 زيان اسقاط"}
+                       SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select " & A.Split(" "c)(0) & ", N'" & A.Substring(6) & "', " & A.Substring(0, 3) &
+                                       " Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = " & A.Split(" "c)(0) & ")")
+                   Next
+                   SQLLib.ExecuteX("Insert Into GoodCategory (CatCode, CatName, CatclassCode) Select 9401, N'اموال آزمون', 4 Where Not Exists (Select 1 From GoodCategory Where CatCode = 9401)" &
+                                   " Delete From As_zcCalc Delete From AS_RepairLog Delete From As_zcClear Delete From As_AssetSaleLog Delete From As_zcMain" &
+                                   " Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo In (Select TempDocNo From A_AccDocuments Where FinancYear = N'1405' And SystemCode = 15)" &
+                                   " Delete From A_AccDocuments Where FinancYear = N'1405' And SystemCode = 15")
+               End Sub)
+    End Sub
+
+    Friend Shared Function Box(Of T As Control)(ByVal F As Control, ByVal Name As String) As T
+        Return CType(F.Controls.Find(Name, True).Single, T)
+    End Function
+
+    ' Clicks the button (or ribbon/bar button) of F that shows Text.
+    Friend Shared Sub Press(ByVal F As Control, ByVal Text As String)
+        Dim Found = All(F).Where(Function(B) TypeOf B Is IButtonControl AndAlso B.Text = Text).ToList
+        If Found.Count = 0 Then Throw New Exception("no button " & Text & " on " & F.Name)
+        CType(Found(0), IButtonControl).PerformClick()
+    End Sub
+
+    ' Clicks the button named Name.
+    Friend Shared Sub Click(ByVal F As Control, ByVal Name As String)
+        CType(Box(Of Control)(F, Name), IButtonControl).PerformClick()
+    End Sub
+
+    Private Shared Function All(ByVal F As Control) As IEnumerable(Of Control)
+        Return F.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(All(C)))
+    End Function
+
+    ' Runs Act answering Yes/OK to each message box and closing the error list (Errdlg); other modal forms go to Answer. Returns the texts shown.
+    Friend Shared Function Shown(ByVal Act As Action, Optional ByVal Answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim Texts As New List(Of String), Seen As New HashSet(Of Form)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If F.GetType.Name.Contains("MessageBox") Then
+                                        Texts.Add(CStr(F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)))
+                                        F.Controls.OfType(Of Button).First.PerformClick()
+                                    ElseIf F.Modal AndAlso Seen.Add(F) Then
+                                        Dim L = F.Controls.Find("lstErrors", True)
+                                        If L.Length > 0 Then
+                                            Texts.AddRange(CType(L(0), ListBox).Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                            F.Close()
+                                        ElseIf Answer IsNot Nothing Then
+                                            Dim D As Form = F
+                                            D.BeginInvoke(Sub()
+                                                              Members.Invoke(D, "OnActivated", EventArgs.Empty)
+                                                              Answer(D)
+                                                          End Sub)
+                                        End If
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    ' Opens the ribbon button of the tab and hands its screen to Check inside frmMain.
+    Friend Shared Sub Screen(ByVal Tab As String, ByVal Button As String, ByVal Check As Action(Of Form))
+        MainTests.FromRibbon(Tab, Button, Check)
+    End Sub
+
+    Private Shared Function Rows(ByVal Sql As String) As String
+        Return String.Join(" | ", SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray.Select(Function(V) Convert.ToString(V)))))
+    End Function
+
+    ' The asset class of the test, as frmBaseSort/frmBaseEdit save it under a group of classes.
+    Private Shared Sub ClassSeeded(ByVal Name As String, ByVal Method As String, ByVal Life As Integer, ByVal Rate As Integer)
+        SQLLib.ExecuteX("Delete From As_BaseZclb Where zclb = N'" & Name & "'" &
+                        " Insert Into As_BaseZclb (secondID, zclb, firstID) Select 9, N'گروه آزمون', 0 Where Not Exists (Select 1 From As_BaseZclb Where zclb = N'گروه آزمون')" &
+                        " Insert Into As_BaseZclb (secondID, zclb, firstID, asset, disposetotal, disposecost, clrAst, saleAst, modAst, zjff, nx, jczl) Select 1, N'" & Name & "', ID, 12101, 12201, 81201, 81301, 61201, 12301, N'" & Method & "', " & Life & ", " & Rate & " From As_BaseZclb Where zclb = N'گروه آزمون'")
+    End Sub
+
+    ' An asset as frmEquipmentInsert saves it (cost Cost, in use from 1405/01/01).
+    Private Shared Sub AssetSeeded(ByVal BH As String, ByVal Name As String, ByVal Cls As String, ByVal Method As String, ByVal Life As Integer, ByVal Rate As Integer, ByVal Cost As Double)
+        SQLLib.ExecuteX("Insert Into As_zcMain (bh, mc, zclb, sybm, syqk, ccrq, rzrq, sl, dj, zcyz, ljzj, zcjz, zjff, nx, jczl) Values (N'" & BH & "', N'" & Name & "', N'" & Cls & "', N'اداري', N'در حال استفاده', " &
+                        DateConvert.DtoN("1405/01/01") & ", " & DateConvert.DtoN("1405/01/01") & ", 1, " & Cost & ", " & Cost & ", 0, " & Cost & ", N'" & Method & "', " & Life & ", " & Rate & ")")
+    End Sub
+
+    ' A unit and an asset name added on the base lists screen (an empty name refused); a class with its three accounts added on the class tree.
+    <Fact>
+    Public Sub BaseListsAndAnAssetClassWithItsAccountsAreSaved()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From As_BaseJldw Where jldw = N'دستگاه آزمون' Delete From Good Where CatCode = 9401 Delete From As_BaseZclb Where zclb = N'رايانه ها'"))
+        Screen("اموال", "اطلاعات پایه", Sub(F)
+            Dim Kind = Box(Of DevExpress.XtraEditors.ComboBoxEdit)(F, "TypeCmb")
+            Kind.SelectedIndex = 6
+            Click(F, "BTNAdd")
+            Box(Of Control)(F, "TXTName").Text = ""
+            Assert.Equal({"! اضافه کردن مورد جدید نباید بدون اطلاعات باشد"}, Shown(Sub() Click(F, "BTNSave")))
+            Box(Of Control)(F, "TXTName").Text = "دستگاه آزمون"
+            Assert.Empty(Shown(Sub() Click(F, "BTNSave")))
+            Kind.SelectedIndex = 0
+            Click(F, "BTNAdd")
+            Box(Of Control)(F, "TXTName").Text = "رايانه همراه"
+            Box(Of DevExpress.XtraEditors.LookUpEdit)(F, "Cmbdw").EditValue = "دستگاه آزمون"
+            Assert.Empty(Shown(Sub() Click(F, "BTNSave")))
+        End Sub)
+        Assert.Equal("رايانه همراه دستگاه آزمون", Rows("Select GoodName, CountUnit From Good Where CatCode = 9401"))
+        Screen("اموال", "طبقه دارایی", Sub(F)
+            Dim Tree = All(F).OfType(Of TreeView).Single
+            Tree.SelectedNode = Tree.Nodes(0)
+            Dim Boxes = Shown(Sub() Press(F, "جدید"), Sub(D)
+                Box(Of Control)(D, "TxtZclb").Text = "رايانه ها"
+                Box(Of DevExpress.XtraEditors.ComboBoxEdit)(D, "CmbZjfs").SelectedIndex = 1
+                Box(Of Control)(D, "TxtNx").Text = "5"
+                For Each P In {"TxtAstCode 12101", "TxtDepAstCode 12201", "TxtCalcAstCode 81201"}
+                    Box(Of Control)(D, P.Split(" "c)(0)).Text = P.Split(" "c)(1)
+                Next
+                Click(D, "CmdOk")
+            End Sub)
+            Assert.Equal({"اطلاعات با موفقیت ذخیره شد!"}, Boxes)
+            Assert.Equal("رايانه ها", Tree.Nodes(0).Nodes.Cast(Of TreeNode).Last.Text)
+        End Sub)
+        Assert.Equal("12101 12201 81201 روش خط مستقيم (خط مستقيم) 5", Rows("Select asset, disposetotal, disposecost, zjff, nx From As_BaseZclb Where zclb = N'رايانه ها'"))
+    End Sub
+
+    ' Two assets registered on the plate the screen makes for the cost centre; a repeated plate is refused.
+    <Fact>
+    Public Sub AssetsAreRegisteredOnNewPlatesAndARepeatedPlateIsRefused()
+        Ui.Run(Sub()
+                   ClassSeeded("ماشين آلات آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0)
+                   SQLLib.ExecuteX("Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Select N'94019001', N'دستگاه تراش', N'عدد', 9401 Where Not Exists (Select 1 From Good Where GoodCode = N'94019001')")
+               End Sub)
+        For Each Plate In {"", "1"}
+            Screen("اموال", "معرفی دارایی ثابت", Sub(F)
+                Box(Of DevExpress.XtraEditors.LookUpEdit)(F, "cmbZclb").EditValue = "ماشين آلات آزمون"
+                Box(Of DevExpress.XtraEditors.LookUpEdit)(F, "cmbSybm").EditValue = "اداري"
+                Box(Of DevExpress.XtraEditors.LookUpEdit)(F, "CmbMC").EditValue = "دستگاه تراش"
+                Box(Of Control)(F, "dtpCcrq").Text = "1405/01/10"
+                Box(Of Control)(F, "dtpRzrq").Text = "1405/01/15"
+                Box(Of Control)(F, "txtSL").Text = "2"
+                Box(Of Control)(F, "txtdj").Text = "5000000"
+                If Plate <> "" Then
+                    Box(Of Control)(F, "txtBH").Text = Plate
+                    Assert.Equal({"شماره پلاک تکراری می باشد"}, Shown(Sub() Click(F, "BTNSave")))
+                End If
+                Assert.Empty(Shown(Sub() Click(F, "BTNTag")))
+                Assert.Equal({"ذخیره دارایی با موفقیت انجام شد!"}, Shown(Sub() Click(F, "BTNSave")))
+            End Sub)
+        Next
+        Assert.Equal("1 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5 | 2 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5",
+                     Rows("Select bh, mc, gbbh, zclb, sybm, sl, zcyz, zcjz, zjff, nx From As_zcMain Order By bh"))
+    End Sub
+End Class
