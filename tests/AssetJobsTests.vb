@@ -157,4 +157,96 @@ Public Class AssetJobsTests
         Assert.Equal("1 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5 | 2 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5",
                      Rows("Select bh, mc, gbbh, zclb, sybm, sl, zcyz, zcjz, zjff, nx From As_zcMain Order By bh"))
     End Sub
+    Private Shared Function Prop(ByVal F As Object, ByVal Name As String) As Object
+        Return F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(F)
+    End Function
+
+    ' The asset system's main window with the grid row of plate BH focused; Act gets it.
+    ' Closing that window asks to leave and ends the program (MainFrm_FormClosing/FormClosed), so the test disposes of it instead.
+    Private Shared Sub OnAsset(ByVal BH As String, ByVal Act As Action(Of Form))
+        Ui.Run(Sub()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "اموال").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "سيستم اموال و دارايي ثابت")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim F = M.MdiChildren.Single
+                       Dim G = CType(Prop(F, "EqGrid"), DevExpress.XtraGrid.Views.Grid.GridView)
+                       G.FocusedRowHandle = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRowCellValue(I, "bh")) = BH)
+                       Act(F)
+                   Finally
+                       M.Dispose()
+                   End Try
+               End Sub)
+    End Sub
+
+    Private Shared Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).Single
+    End Function
+
+    Private Shared Function Voucher(ByVal Desc As String) As String
+        Return Rows("Select I.AstAccCode, I.DetailAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Join A_AccDocuments D On D.FinancYear = I.FinancYear And D.TempDocNo = I.TempDocNo" &
+                    " Where D.SystemCode = 15 And D.DocDesc Like N'" & Desc & "%' Order By I.DebtPrice Desc, I.AstAccCode")
+    End Function
+
+    ' A repair of plate 101 from its edit screen posts its voucher (asset against the repairer) and raises its cost; a zero amount is refused.
+    <Fact>
+    Public Sub RepairPostsItsVoucherAndRaisesTheCost()
+        Ui.Run(Sub()
+                   ClassSeeded("اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0)
+                   AssetSeeded("101", "ميز", "اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0, 4000000)
+               End Sub)
+        OnAsset("101", Sub(F)
+            Press(F, "اصلاح و سند دارایی")
+            Dim U = Opened(Of Asset.Asset.Equipment.frmEquipmentUpdate)()
+            Try
+                Press(U, "الحاق یا تعمیرات")
+                Dim T = Opened(Of Asset.Asset.Equipment.frmEquipmentTamir)()
+                Box(Of Control)(T, "dtpTransDate").Text = "1405/02/01"
+                Box(Of Control)(T, "TxtPerson").Text = "1001"
+                Box(Of Control)(T, "txtTamir").Text = "0"
+                Assert.Equal({"مطمین هستید؟"}, Shown(Sub() Click(T, "BtnTrans")))
+                Assert.Equal("مبلغ صحیح تعمیر وارد گردد!", CType(Prop(T, "errText"), ErrorProvider).GetError(Box(Of Control)(T, "txtTamir")))
+                Box(Of Control)(T, "txtTamir").Text = "1000000"
+                Assert.Equal({"مطمین هستید؟", "تعمیر این پلاک با موفقیت انجام شد!"}, Shown(Sub() Click(T, "BtnTrans")))
+                Assert.Equal(1, CType(Prop(T, "EqGrid"), DevExpress.XtraGrid.Views.Grid.GridView).RowCount)
+            Finally
+                U.Close()
+            End Try
+        End Sub)
+        Assert.Equal("12101  1000000 0 | 12301 1001 0 1000000", Voucher("الحاق"))
+        Assert.Equal("101 1000000 1001", Rows("Select bh, Price, detailcode From AS_RepairLog"))
+        Assert.Equal("5000000 5000000", Rows("Select zcyz, zcjz From As_zcMain Where bh = N'101'"))
+    End Sub
+
+    ' Plate 102 sold from the main window's dispose screen: its voucher takes the cost and accumulated depreciation out against the buyer,
+    ' the asset leaves the register and shows in the disposal list; an empty buyer is refused.
+    <Fact>
+    Public Sub SalePostsItsVoucherAndTakesTheAssetOffTheRegister()
+        Ui.Run(Sub()
+                   ClassSeeded("اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0)
+                   AssetSeeded("102", "صندلي", "اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0, 3000000)
+                   SQLLib.ExecuteX("Update As_zcMain Set ljzj = 1000000, zcjz = 2000000 Where bh = N'102'")
+               End Sub)
+        OnAsset("102", Sub(F)
+            Press(F, "انتقال و حذف دارایی")
+            Dim C = Opened(Of Asset.Asset.Equipment.frmEquipmentClear)()
+            Try
+                Box(Of DevExpress.XtraEditors.LookUpEdit)(C, "cmbQlfs").EditValue = "فروش"
+                Box(Of Control)(C, "dtpQlrq").Text = "1405/03/01"
+                Box(Of Control)(C, "txtSale").Text = "2500000"
+                Assert.Empty(Shown(Sub() Click(C, "BtnClear")))
+                Assert.Equal("لطفا مرکز خریدار اموال وارد گردد!", CType(Prop(C, "errText"), ErrorProvider).GetError(Box(Of Control)(C, "txtSccjDesc")))
+                Box(Of Control)(C, "txtSccj").Text = "1001"
+                Members.Invoke(Box(Of Control)(C, "txtSccj"), "OnLeave", EventArgs.Empty)
+                Assert.Equal({"اسقاط یا فروش دارایی ثابت انجام شد!"}, Shown(Sub() Click(C, "BtnClear")))
+            Finally
+                C.Close()
+            End Try
+        End Sub)
+        Assert.Equal("61201 1001 2500000 0 | 12201  1000000 0 | 12101  0 3000000 | 81301  0 500000", Voucher("فروش"))
+        Assert.Equal("", Rows("Select bh From As_zcMain Where bh = N'102'"))
+        Assert.Equal("فروش 102 2500000", Rows("Select C.qlfs, C.bh, S.valdispose From As_zcClear C Join As_AssetSaleLog S On S.bh = C.bh"))
+    End Sub
 End Class
