@@ -1,4 +1,5 @@
 -- 002_Asset: the fixed-asset register, its lookup lists, depreciation, disposals, repairs and their accounting documents.
+-- valdispose (scrap value) is 0 unless given: the depreciation screen compares it as a number.
 CREATE TABLE As_zcMain (
     bh nvarchar(50) NOT NULL PRIMARY KEY,
     mc nvarchar(200) NULL, xh nvarchar(100) NULL, zclb nvarchar(100) NULL, gbbh nvarchar(30) NULL, xxpz nvarchar(200) NULL,
@@ -8,7 +9,7 @@ CREATE TABLE As_zcMain (
     djrq int NULL, djr nvarchar(100) NULL, DetailCode int NULL, DetailCodeDesc nvarchar(200) NULL,
     tempdocno int NULL, docyear int NULL, rdno int NULL, rdtype int NULL, invname nvarchar(200) NULL,
     tempdocnouse int NULL, docyearuse int NULL, rdnouse int NULL, yearrdnouse int NULL, idAutoDocBuy bigint NULL, idAutoDocUse bigint NULL,
-    Tax int NULL, memo nvarchar(500) NULL, valdispose float NULL
+    Tax int NULL, memo nvarchar(500) NULL, valdispose float NOT NULL DEFAULT 0
 )
 GO
 -- A disposed asset as it stood (sale price in valdispose); a return puts it back.
@@ -133,7 +134,7 @@ BEGIN
     BEGIN
         IF NOT EXISTS (SELECT * FROM As_zcMain WHERE bh = @bh)
             INSERT INTO As_zcMain SELECT bh, mc, xh, zclb, gbbh, xxpz, sccj, sccjDesc, ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx,
-                djrq, djr, DetailCode, DetailCodeDesc, tempdocno, docyear, rdno, rdtype, invname, tempdocnouse, docyearuse, rdnouse, yearrdnouse, idAutoDocBuy, idAutoDocUse, Tax, memo, NULL
+                djrq, djr, DetailCode, DetailCodeDesc, tempdocno, docyear, rdno, rdtype, invname, tempdocnouse, docyearuse, rdnouse, yearrdnouse, idAutoDocBuy, idAutoDocUse, Tax, memo, 0
             FROM As_AssetSaleLog WHERE bh = @bh
         SELECT @Cost = zcyz, @Acc = ljzj, @Amount = ISNULL(valdispose, 0), @zclb = zclb, @DetailCode = ISNULL(@DetailCode, DetailCode) FROM As_AssetSaleLog WHERE bh = @bh
         DELETE FROM As_AssetSaleLog WHERE bh = @bh

@@ -249,4 +249,29 @@ Public Class AssetJobsTests
         Assert.Equal("", Rows("Select bh From As_zcMain Where bh = N'102'"))
         Assert.Equal("فروش 102 2500000", Rows("Select C.qlfs, C.bh, S.valdispose From As_zcClear C Join As_AssetSaleLog S On S.bh = C.bh"))
     End Sub
+    ' Depreciation to 1405/03/31 of a straight-line asset (3,650,000 over 5 years: 2,000 a day for 93 days) and a declining one (20% of 1,000,000 a year):
+    ' saved with one voucher for their class and cost centre, then the last voucher reversed, which gives the values back.
+    <Fact>
+    Public Sub DepreciationOfTwoMethodsIsSavedWithItsVoucherAndReversed()
+        Ui.Run(Sub()
+                   ClassSeeded("اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0)
+                   AssetSeeded("201", "ميز", "اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0, 3650000)
+                   AssetSeeded("202", "كمد", "اثاثيه آزمون", "روش استهلاک نزولي", 0, 20, 1000000)
+               End Sub)
+        Screen("اموال", "محاسبه استهلاک دارایی ثابت", Sub(F)
+            CType(Prop(F, "dtptoDate"), DevExpress.XtraBars.BarEditItem).EditValue = "1405/03/31"
+            Press(F, "انتخاب کالاهای دارای شرایط محاسبه استهلاک")
+            Press(F, "پیش محاسبه استهلاک")
+            Dim G = CType(Prop(F, "dgvEquiment"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Assert.Equal({"201 93 186000 3464000", "202 93 50959 949041"}, Enumerable.Range(0, G.RowCount).Select(Function(I) G.GetRowCellValue(I, "bh") & " " & G.GetRowCellValue(I, "day") & " " & G.GetRowCellValue(I, "price") & " " & G.GetRowCellValue(I, "newprice")).ToArray)
+            Assert.Equal({" محاسبه و اسناد حسابداری با موفقیت ثبت شد"}, Shown(Sub() Press(F, "ذخیره و صدور سند استهلاک")))
+            Assert.Equal("81201  236959 0 | 12201  0 236959", Voucher("استهلاک"))
+            Assert.Equal("186000 3464000 | 50959 949041", Rows("Select ljzj, zcjz From As_zcMain Order By bh"))
+            Dim Boxes = Shown(Sub() Press(F, "برگشت آخرین سند استهلاک"))
+            Assert.Equal(" ! اسناد حسابداری با موفقیت برگشت زده شد ", Boxes.Last)
+        End Sub)
+        Assert.Equal("0 3650000 | 0 1000000", Rows("Select ljzj, zcjz From As_zcMain Order By bh"))
+        Assert.Equal("", Rows("Select bh From As_zcCalc"))
+        Assert.Equal("", Voucher("استهلاک"))
+    End Sub
 End Class

@@ -619,6 +619,11 @@ AfterCommit:
         ' A negative result goes to the rollback path.
         s = ExecuteX(allcoms, False, 200, False, True, 0, tran)
         If s < 0 Then GoTo AfterCommit
+        ' The voucher of those rows goes with them.
+        Dim cmdDoc As New SqlCommand("EXEC A_spDeleteDoc @FinancYear, @TempDocNo", Pub1.MyCn, tran)
+        cmdDoc.Parameters.AddWithValue("@FinancYear", dtMaxDocId.Rows(0).Item(0).ToString)
+        cmdDoc.Parameters.AddWithValue("@TempDocNo", dtMaxDocId.Rows(0).Item(1))
+        cmdDoc.ExecuteNonQuery()
 
 
         tran.Commit()
