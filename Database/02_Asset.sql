@@ -200,3 +200,33 @@ BEGIN
         UPDATE As_zcClear SET tempdocnoclear = @Temp, docyearclear = @FinancYear, idAutoDocclear = @IdAutoDoc WHERE ID = (SELECT MAX(ID) FROM As_zcClear WHERE bh = @bh)
 END
 GO
+-- Invoice credit days of a detail account for a good in a year (frmPersonCredit).
+CREATE TABLE Inv_GoodPersonCredit (
+    IdFDG int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FinancYear nvarchar(4) NOT NULL, DetailAccCode int NOT NULL, GoodCode nvarchar(30) NOT NULL, CreditDays int NOT NULL DEFAULT 0
+)
+GO
+-- Each detail account of the class (or the one account) against each good of the goods group (or the one good), with the credit days
+-- set for the year; idFDG 0 and CreditDays 0 where none is set. The codes are patterns (the screen starts the good at '%').
+CREATE PROCEDURE Inv_spGoodPersonCreditBase
+    @FinancYear nvarchar(4), @DetailClass nvarchar(20) = NULL, @GoodGroup nvarchar(20) = NULL, @DetailAccCode nvarchar(20) = NULL, @GoodCode nvarchar(30) = NULL
+AS
+SELECT D.DetailAccCode, D.DetailAccDesc, G.GoodCode, G.GoodName, ISNULL(C.IdFDG, 0) AS idFDG, ISNULL(C.CreditDays, 0) AS CreditDays
+FROM A_DetailAccIdent D CROSS JOIN Good G
+LEFT JOIN Inv_GoodPersonCredit C ON C.FinancYear = @FinancYear AND C.DetailAccCode = D.DetailAccCode AND C.GoodCode = G.GoodCode
+WHERE (@DetailClass IS NULL OR D.DetailClass = @DetailClass) AND (@DetailAccCode IS NULL OR CAST(D.DetailAccCode AS nvarchar(20)) LIKE @DetailAccCode)
+    AND (@GoodGroup IS NULL OR G.GID IN (SELECT GID FROM GoodGroup WHERE GCode = @GoodGroup)) AND (@GoodCode IS NULL OR G.GoodCode LIKE @GoodCode)
+ORDER BY D.DetailAccCode, G.GoodCode
+GO
+-- Messages a user sends to the suite's makers (frmVOCSendMsg) and their kinds; no screen adds a kind.
+CREATE TABLE vocMsgType (TypeID int NOT NULL PRIMARY KEY, TypeDesc nvarchar(100) NOT NULL)
+GO
+INSERT INTO vocMsgType (TypeID, TypeDesc) VALUES (1, N'پيشنهاد')
+INSERT INTO vocMsgType (TypeID, TypeDesc) VALUES (2, N'انتقاد')
+INSERT INTO vocMsgType (TypeID, TypeDesc) VALUES (3, N'گزارش خطا')
+GO
+CREATE TABLE vocMessage (
+    MsgID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ownerID int NOT NULL, SystemID int NULL, msgDesc nvarchar(max) NULL, MsgType int NULL, MsgDate datetime NOT NULL DEFAULT GETDATE()
+)
+GO

@@ -10,6 +10,7 @@ GO
 IF OBJECT_ID('GoodGroup') IS NULL
 CREATE TABLE GoodGroup (
     GID int NOT NULL PRIMARY KEY,
+    GCode nvarchar(20) NULL,
     GName nvarchar(200) NOT NULL,
     Capacity float NULL
 )

@@ -274,4 +274,46 @@ Public Class AssetJobsTests
         Assert.Equal("", Rows("Select bh From As_zcCalc"))
         Assert.Equal("", Voucher("استهلاک"))
     End Sub
+    ' Credit days of two customers of a detail class for two goods of a goods group: loaded, set, saved, then one cleared; an empty class is refused.
+    <Fact>
+    Public Sub InvoiceCreditDaysAreSetPerCustomerAndGood()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inv_GoodPersonCredit Delete From A_DetailAccIdent Where DetailAccCode In (9501, 9502) Delete From A_DetailClass Where ClassCode = 95" &
+                                     " Delete From Good Where GoodCode In (N'95001', N'95002') Delete From GoodGroup Where GID = 95" &
+                                     " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'مشتريان آزمون', 2)" &
+                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9501, N'مشتري الف', 95)" &
+                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9502, N'مشتري ب', 95)" &
+                                     " Insert Into GoodGroup (GID, GCode, GName) Values (95, N'95', N'گروه آزمون')" &
+                                     " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'95001', N'كالاي الف', 1, 95)" &
+                                     " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'95002', N'كالاي ب', 1, 95)"))
+        Screen("اموال", "تعيين مدت اعتبار فاکتور ...", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxCredit")
+            Box(Of ComboBox)(F, "cmbDetailClass").SelectedValue = 95
+            Box(Of ComboBox)(F, "cmbGoodGroup").SelectedValue = "95"
+            Box(Of Control)(F, "txtCredit").Text = "0"
+            Assert.Empty(Shown(Sub() Click(F, "CmdRet")))
+            Assert.Equal({"9501 95001", "9501 95002", "9502 95001", "9502 95002"}, Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.get_TextMatrix(R, 1) & " " & G.get_TextMatrix(R, 3)).ToArray)
+            G.set_TextMatrix(1, 5, "30")
+            G.set_TextMatrix(4, 5, "45")
+            Assert.Equal({"عمليات انجام شد"}, Shown(Sub() Click(F, "CmdSave")))
+            Assert.Equal("9501 95001 30 | 9502 95002 45", Rows("Select DetailAccCode, GoodCode, CreditDays From Inv_GoodPersonCredit Where FinancYear = N'1405' Order By DetailAccCode"))
+            Assert.Equal("45", G.get_TextMatrix(4, 5))
+            G.set_TextMatrix(1, 5, "0")
+            Assert.Equal({"عمليات انجام شد"}, Shown(Sub() Click(F, "CmdSave")))
+            Assert.Equal("9502 95002 45", Rows("Select DetailAccCode, GoodCode, CreditDays From Inv_GoodPersonCredit Order By DetailAccCode"))
+            Box(Of Control)(F, "txtDetailClass").Text = ""
+            Assert.Equal({"كد طبقه تفصيل را وارد نماييد"}, Shown(Sub() Click(F, "CmdSave")))
+        End Sub)
+    End Sub
+
+    ' A message of the chosen kind is kept under the sender's code.
+    <Fact>
+    Public Sub MessageIsSentWithItsKind()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From vocMessage"))
+        Screen("اموال", "ارسال پيام", Sub(F)
+            Box(Of ComboBox)(F, "msgType").SelectedValue = 3
+            Box(Of Control)(F, "msgDesc").Text = "گزارش ماهانه باز نمي شود"
+            Assert.Empty(Shown(Sub() Click(F, "cmdSave")))
+        End Sub)
+        Assert.Equal("1 گزارش ماهانه باز نمي شود 3", Rows("Select ownerID, msgDesc, MsgType From vocMessage"))
+    End Sub
 End Class
