@@ -480,6 +480,7 @@ Friend Class frmMethodEdit
                 Tr.Commit()
 
                 pNode_.SelectedImageIndex = r
+                pNode_.Text = Trim(GName.Text) & " " & Trim(GCode.Text)
                 State_ = 3
                 GCode.Tag = GCode.Text
 
