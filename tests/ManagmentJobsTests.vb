@@ -24,7 +24,10 @@ Public Class ManagmentJobsTests
     ' A method without a code is refused.
     <Fact>
     Public Sub MethodAddedAndRenamedShowsInTheTreeThatOpenedIt()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From DetailMethod Where GCode = N'9101' Delete From Method Where GCode = 9101"))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From DetailMethod Where GCode = N'9101' Delete From Method Where GCode = 9101")
+               End Sub)
         AssetJobsTests.Screen("مديريت", "روشهاي سيستم", Sub(F)
             Dim Tree = AssetJobsTests.Box(Of TreeView)(F, "TreeView1")
             RightClicked(Tree, Tree.Nodes(0))
