@@ -1,4 +1,5 @@
 -- 002_Asset: the fixed-asset register, its lookup lists, depreciation, disposals, repairs and their accounting documents.
+-- valdispose (scrap value) is 0 unless given: the depreciation screen compares it as a number.
 CREATE TABLE As_zcMain (
     bh nvarchar(50) NOT NULL PRIMARY KEY,
     mc nvarchar(200) NULL, xh nvarchar(100) NULL, zclb nvarchar(100) NULL, gbbh nvarchar(30) NULL, xxpz nvarchar(200) NULL,
@@ -8,7 +9,7 @@ CREATE TABLE As_zcMain (
     djrq int NULL, djr nvarchar(100) NULL, DetailCode int NULL, DetailCodeDesc nvarchar(200) NULL,
     tempdocno int NULL, docyear int NULL, rdno int NULL, rdtype int NULL, invname nvarchar(200) NULL,
     tempdocnouse int NULL, docyearuse int NULL, rdnouse int NULL, yearrdnouse int NULL, idAutoDocBuy bigint NULL, idAutoDocUse bigint NULL,
-    Tax int NULL, memo nvarchar(500) NULL, valdispose float NULL
+    Tax int NULL, memo nvarchar(500) NULL, valdispose float NOT NULL DEFAULT 0
 )
 GO
 -- A disposed asset as it stood (sale price in valdispose); a return puts it back.
@@ -82,6 +83,12 @@ CREATE TABLE A_Arz (
 GO
 INSERT INTO As_BaseDefaultNO (firstNO, CaptionStatusUse, CaptionStatusUnUse, Percentunuse, Percentdispose) VALUES ('1', N'در حال استفاده', N'بلا استفاده', 0, 0)
 GO
+-- The use states the depreciation reads by As_BaseDefaultNO's captions (frmBaseInfo keeps the first two), and the cost centres, which no screen adds.
+INSERT INTO As_BaseSyqk (syqk) VALUES (N'در حال استفاده')
+INSERT INTO As_BaseSyqk (syqk) VALUES (N'بلا استفاده')
+INSERT INTO As_BaseSybm (sybm) VALUES (N'اداري')
+INSERT INTO As_BaseSybm (sybm) VALUES (N'توليد')
+GO
 INSERT INTO As_BaseQlfs (qlfs) VALUES (N'فروش')
 INSERT INTO As_BaseQlfs (qlfs) VALUES (N'اسقاط')
 GO
@@ -127,7 +134,7 @@ BEGIN
     BEGIN
         IF NOT EXISTS (SELECT * FROM As_zcMain WHERE bh = @bh)
             INSERT INTO As_zcMain SELECT bh, mc, xh, zclb, gbbh, xxpz, sccj, sccjDesc, ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx,
-                djrq, djr, DetailCode, DetailCodeDesc, tempdocno, docyear, rdno, rdtype, invname, tempdocnouse, docyearuse, rdnouse, yearrdnouse, idAutoDocBuy, idAutoDocUse, Tax, memo, NULL
+                djrq, djr, DetailCode, DetailCodeDesc, tempdocno, docyear, rdno, rdtype, invname, tempdocnouse, docyearuse, rdnouse, yearrdnouse, idAutoDocBuy, idAutoDocUse, Tax, memo, 0
             FROM As_AssetSaleLog WHERE bh = @bh
         SELECT @Cost = zcyz, @Acc = ljzj, @Amount = ISNULL(valdispose, 0), @zclb = zclb, @DetailCode = ISNULL(@DetailCode, DetailCode) FROM As_AssetSaleLog WHERE bh = @bh
         DELETE FROM As_AssetSaleLog WHERE bh = @bh
@@ -192,4 +199,34 @@ BEGIN
     IF @DocType IN (4, 5)
         UPDATE As_zcClear SET tempdocnoclear = @Temp, docyearclear = @FinancYear, idAutoDocclear = @IdAutoDoc WHERE ID = (SELECT MAX(ID) FROM As_zcClear WHERE bh = @bh)
 END
+GO
+-- Invoice credit days of a detail account for a good in a year (frmPersonCredit).
+CREATE TABLE Inv_GoodPersonCredit (
+    IdFDG int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FinancYear nvarchar(4) NOT NULL, DetailAccCode int NOT NULL, GoodCode nvarchar(30) NOT NULL, CreditDays int NOT NULL DEFAULT 0
+)
+GO
+-- Each detail account of the class (or the one account) against each good of the goods group (or the one good), with the credit days
+-- set for the year; idFDG 0 and CreditDays 0 where none is set. The codes are patterns (the screen starts the good at '%').
+CREATE PROCEDURE Inv_spGoodPersonCreditBase
+    @FinancYear nvarchar(4), @DetailClass nvarchar(20) = NULL, @GoodGroup nvarchar(20) = NULL, @DetailAccCode nvarchar(20) = NULL, @GoodCode nvarchar(30) = NULL
+AS
+SELECT D.DetailAccCode, D.DetailAccDesc, G.GoodCode, G.GoodName, ISNULL(C.IdFDG, 0) AS idFDG, ISNULL(C.CreditDays, 0) AS CreditDays
+FROM A_DetailAccIdent D CROSS JOIN Good G
+LEFT JOIN Inv_GoodPersonCredit C ON C.FinancYear = @FinancYear AND C.DetailAccCode = D.DetailAccCode AND C.GoodCode = G.GoodCode
+WHERE (@DetailClass IS NULL OR D.DetailClass = @DetailClass) AND (@DetailAccCode IS NULL OR CAST(D.DetailAccCode AS nvarchar(20)) LIKE @DetailAccCode)
+    AND (@GoodGroup IS NULL OR G.GID IN (SELECT GID FROM GoodGroup WHERE GCode = @GoodGroup)) AND (@GoodCode IS NULL OR G.GoodCode LIKE @GoodCode)
+ORDER BY D.DetailAccCode, G.GoodCode
+GO
+-- Messages a user sends to the suite's makers (frmVOCSendMsg) and their kinds; no screen adds a kind.
+CREATE TABLE vocMsgType (TypeID int NOT NULL PRIMARY KEY, TypeDesc nvarchar(100) NOT NULL)
+GO
+INSERT INTO vocMsgType (TypeID, TypeDesc) VALUES (1, N'پيشنهاد')
+INSERT INTO vocMsgType (TypeID, TypeDesc) VALUES (2, N'انتقاد')
+INSERT INTO vocMsgType (TypeID, TypeDesc) VALUES (3, N'گزارش خطا')
+GO
+CREATE TABLE vocMessage (
+    MsgID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    ownerID int NOT NULL, SystemID int NULL, msgDesc nvarchar(max) NULL, MsgType int NULL, MsgDate datetime NOT NULL DEFAULT GETDATE()
+)
 GO
