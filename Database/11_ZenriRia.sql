@@ -312,7 +312,8 @@ LEFT JOIN FactItem1 i ON i.TypeNo = f.TypeNo AND i.FinancYear = f.FinancYear AND
 LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1
 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
 GO
--- Customers' particulars: ActArea is the customer's visitor (a detail account), EMail the customer group, Dsc3 the credit amount.
+-- Customers' particulars: ActArea is the customer's visitor (a detail account), EMail the customer group, Dsc3 the credit amount, IsBlock a blocked customer,
+-- ForiegnStatus 0 active (a new customer), 1 inactive.
 CREATE TABLE CompanyPersonIdent (
     CompanyCode int NOT NULL PRIMARY KEY,
     ActArea int NULL,
@@ -321,7 +322,7 @@ CREATE TABLE CompanyPersonIdent (
     Dsc2 nvarchar(200) NULL, Dsc3 float NULL, Dsc4 nvarchar(200) NULL, OtherSpec nvarchar(200) NULL, FactoryAdd nvarchar(200) NULL, creditDate nvarchar(200) NULL,
     pType int NULL, idNo nvarchar(200) NULL, IssuePlace nvarchar(200) NULL, BDate nvarchar(200) NULL, BankName nvarchar(200) NULL, BPlace nvarchar(200) NULL,
     FatherName nvarchar(200) NULL, LawyerCode nvarchar(200) NULL, StockMarketCode nvarchar(200) NULL, PIN nvarchar(200) NULL, Account nvarchar(200) NULL, Mobile nvarchar(200) NULL,
-    EMail nvarchar(200) NULL, FName nvarchar(200) NULL, AccountType int NULL, BranchCode nvarchar(200) NULL, ForiegnStatus int NULL, Login nvarchar(200) NULL,
+    EMail nvarchar(200) NULL, FName nvarchar(200) NULL, AccountType int NULL, BranchCode nvarchar(200) NULL, ForiegnStatus int NULL DEFAULT 0, Login nvarchar(200) NULL,
     PassWord nvarchar(200) NULL, CityCode int NULL, BirthDate nvarchar(200) NULL, Dsc7 nvarchar(200) NULL, Dsc8 nvarchar(200) NULL, Dsc9 nvarchar(200) NULL,
     Dsc10 nvarchar(200) NULL, Spec10 nvarchar(200) NULL, Spec11 nvarchar(200) NULL, Spec12 nvarchar(200) NULL, Spec13 nvarchar(200) NULL, Spec14 nvarchar(200) NULL,
     Spec15 nvarchar(200) NULL, Spec16 nvarchar(200) NULL, Spec17 nvarchar(200) NULL, Spec18 nvarchar(200) NULL, Spec19 nvarchar(200) NULL, Spec20 nvarchar(200) NULL,
@@ -329,8 +330,8 @@ CREATE TABLE CompanyPersonIdent (
     Spec27 nvarchar(200) NULL, Spec28 nvarchar(200) NULL, Spec29 nvarchar(200) NULL, Spec30 nvarchar(200) NULL, Spec31 nvarchar(200) NULL, Spec32 nvarchar(200) NULL,
     Spec33 nvarchar(200) NULL, Spec34 nvarchar(200) NULL, Spec35 nvarchar(200) NULL, Spec36 nvarchar(200) NULL, Spec37 nvarchar(200) NULL, Spec38 nvarchar(200) NULL,
     Spec39 nvarchar(200) NULL, Spec40 nvarchar(200) NULL, Spec41 nvarchar(200) NULL, Spec42 nvarchar(200) NULL, Spec43 nvarchar(200) NULL, Spec44 nvarchar(200) NULL,
-    Spec46 nvarchar(200) NULL, Spec48 nvarchar(200) NULL, Spec49 nvarchar(200) NULL,
-    DistPath nvarchar(200) NULL
+    Spec45 nvarchar(200) NULL, Spec46 nvarchar(200) NULL, Spec48 nvarchar(200) NULL, Spec49 nvarchar(200) NULL,
+    DistPath nvarchar(200) NULL, IsBlock bit NULL
 )
 GO
 CREATE TABLE S_PromotionConditions (

@@ -5,16 +5,18 @@ Imports ZenriRia.DistributionSystem.Sales
 
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
-    ' Customer 9401 (visitor 9402), goods Z9401/Z9402; none of their orders or invoices left. Settlement type 1 offered to orders (014's type groups).
+    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders or invoices left. Settlement type 1 offered to orders (014's type groups).
     Private Shared Sub Parties()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 = 9401)" &
                                    " Delete From Fact Where DetailCode1 = 9401 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 = 9401" &
-                                   " Delete From CompanyPersonIdent Where CompanyCode = 9401 Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
-                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9401, N'مشتري پخش')" &
+                                   " Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 94) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (94, N'مشتريان پخش', 2)" &
+                                   " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري پخش', 94) Insert Into CompanyPersonIdent (CompanyCode) Values (9401)" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'ويزيتور پخش')" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)" &
@@ -139,5 +141,58 @@ Public Class ZenriRiaJobsTests
                 NewOrder(M, {"Z9402", 2D, 2000D})
             End Sub)
         Assert.Equal({"Z9402 2"}, Rows("Select b.GoodCode, b.Amount From GRDBHeader h Join GoodRDBase b On b.TypeNo = h.TypeNo And b.FinancYear = h.FinancYear And b.RDBaseNo = h.RDBaseNo Where h.DetailCode1 = 9401"))
+    End Sub
+
+    ' The customer entry the list's button opened (a window of its own): code, name, class and one particular typed, then saved.
+    Private Shared Sub EnterCustomer(ByVal Code As String, ByVal Name As String, ByVal Field As String, ByVal Value As String)
+        Dim E = Application.OpenForms.OfType(Of FrmCustomerEntry).Single
+        If Code <> "" Then
+            CType(Members.Field(E, "txtCode"), TextBox).Text = Code : CType(Members.Field(E, "txtName"), TextBox).Text = Name
+            CType(Members.Field(E, "cmbClass"), ComboBox).SelectedValue = 94
+        End If
+        CType(Members.Field(E, "fields"), DataTable).Select("Field = '" & Field & "'")(0)("Value") = Value
+        Assert.Empty(Dialogs.Answering(Sub() Btn(E, "ثبت").PerformClick()))
+        Assert.False(E.Visible)
+    End Sub
+
+    ' تعریف مشتریان, new: customer 9403 of class 94 with his phone, listed once saved.
+    <Fact>
+    Public Sub NewCustomerIsSavedAndListed()
+        Parties()
+        Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
+            Sub(H)
+                Click(H, "radMenuItem2")
+                EnterCustomer("9403", "مشتري تازه", "Tel", "021-5550")
+                Dialogs.Answering(Sub() Click(H, "radMenuItem1"))
+                Dim G = CType(Members.Field(H, "gridBatch"), Janus.Windows.GridEX.GridEX)
+                Assert.Contains("9403 مشتري تازه 021-5550", Enumerable.Range(0, G.RowCount).Select(Function(I) String.Format("{0} {1} {2}", G.GetRow(I).Cells("DetailAccCode").Value, G.GetRow(I).Cells("DetailAccDesc").Value, G.GetRow(I).Cells("Tel").Value)))
+            End Sub)
+        Assert.Equal({"9403 94 021-5550"}, Rows("Select a.DetailAccCode, a.DetailClass, c.Tel From A_DetailAccIdent a Join CompanyPersonIdent c On c.CompanyCode = a.DetailAccCode Where a.DetailAccCode = 9403"))
+    End Sub
+
+    ' اعتبارات مشتریان: 9401's credit set to 5000 on his row; his approved order of 7000 is then listed over credit, with the reason, where credit is checked.
+    <Fact>
+    Public Sub CreditSetOnTheCustomerIsCheckedOnHisApprovedOrder()
+        Parties()
+        Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerEtebarat)("اعتبارات مشتریان",
+            Sub(C)
+                CType(Members.Field(C, "ucCustomer"), UCSelector).ID = "9401"
+                Dialogs.Answering(Sub() Click(C, "radMenuItem1"))
+                CType(Members.Field(C, "gridBatch"), Janus.Windows.GridEX.GridEX).Row = 0
+                Click(C, "radMenuItem3")
+                EnterCustomer("", "", "Dsc3", "5000")
+            End Sub)
+        Assert.Equal({"5000"}, Rows("Select Dsc3 From CompanyPersonIdent Where CompanyCode = 9401"))
+        Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})
+                Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                Dialogs.Answering(Sub() Click(M, "radMenuItem1"))
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                Dialogs.Answering(Sub() Click(M, "radMenuItem7"))
+                Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
+                Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(M, "radMenuRetMain"), ToolStripMenuItem).DropDownItems(0).PerformClick()))
+                Assert.Equal({"مانده مشتری با این سفارش از اعتبار او بیشتر است"}, Enumerable.Range(0, Ok.RowCount).Where(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401").Select(Function(I) CStr(Ok.GetRow(I).Cells("ErrorDesc").Value)))
+            End Sub)
     End Sub
 End Class

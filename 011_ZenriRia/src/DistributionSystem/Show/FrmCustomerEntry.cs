@@ -1,4 +1,5 @@
-// Customer definition (not shipped): the customer's CompanyPersonIdent fields, all of them (ShowType 1) or its credit fields (ShowType 2); a new customer also gets its A_DetailAccIdent row. FrmOrderOkOption lists the customer's invoices for an approved order.
+// Customer definition (not shipped): the customer's CompanyPersonIdent fields, all of them (ShowType 1) or its credit fields (ShowType 2); a new customer also gets its A_DetailAccIdent row
+// (the fields left empty take their defaults). FrmOrderOkOption lists the customer's invoices for an approved order.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -60,7 +61,7 @@ namespace ZenriRia
         {
             grid.EndEdit();
             if (txtCode.Text.Trim() == "" || txtName.Text.Trim() == "") { MessageBox.Show("کد و نام مشتری را وارد نمایید"); return; }
-            var values = fields.Rows.Cast<DataRow>().ToList();
+            var values = fields.Rows.Cast<DataRow>().Where(r => IsEdit || !(r["Value"] is DBNull || r["Value"] as string == "")).ToList();
             var prms = new List<SqlParameter> { new SqlParameter("@Code", txtCode.Text.Trim()), new SqlParameter("@Name", txtName.Text.Trim()) };
             for (int i = 0; i < values.Count; i++)
                 prms.Add(new SqlParameter("@p" + i, values[i]["Value"] is string s && s == "" ? DBNull.Value : values[i]["Value"]));
