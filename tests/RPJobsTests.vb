@@ -417,6 +417,49 @@ Public Class RPJobsTests
         Assert.Equal(9461, CInt(TestDb.Scalar("Select TGCode From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461")))
     End Sub
 
+    ' The cheque printer's list (its report button): the cheque just printed is found by its payee and marked bounced.
+    ' The list is the printer's own file (data, beside the program), kept from run to run: the payee is one of this run.
+    <Fact>
+    Public Sub PrintedChequeIsListedByItsPayeeAndItsStateIsSet()
+        Dim States As New List(Of String), Payee = "شركت آزمون چاپ " & Environment.TickCount
+        FromRibbon("پرداخت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.StrCheqDate.Text = "1405/10/20"
+            F.ntxtPrice.Value = 7700000
+            F.CheqNo.Text = "940701"
+            F.DetailDesc1.Text = Payee
+            Dim Boxes = Dialogs.Answering(Of Form)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+                Sub(D)
+                    If TypeOf D Is RP.FrmCheqPrint Then
+                        Dim P = CType(D, RP.FrmCheqPrint)
+                        P.button1.PerformClick()
+                        Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text = "cheque.mrt").Close()
+                        P.BeginInvoke(Sub()
+                                          Members.Invoke(P.PIC_Report, "OnClick", EventArgs.Empty)
+                                          P.Close()
+                                      End Sub)
+                    ElseIf TypeOf D Is RP.frmChequePrintRep Then
+                      Try
+                        Dim Grid = CType(Members.Field(D, "_DGV_Report"), DataGridView)
+                        CType(Members.Field(D, "_TXT_VajhSearch"), TextBox).Text = Payee
+                        States.Add(Grid.RowCount & ":" & Convert.ToString(Grid.Rows(0).Cells("mablagh").Value))
+                        Members.Invoke(Members.Field(D, "_PIC_SetState"), "OnClick", EventArgs.Empty)
+                        CType(Members.Field(D, "_CMB_State"), ComboBox).SelectedIndex = 1
+                        CType(Members.Field(D, "_BTN_SetState"), Button).PerformClick()
+                        States.Add(Convert.ToString(Grid.Rows(0).Cells("state").Value))
+                      Catch Ex As Exception
+                        States.Add(Ex.ToString)
+                      Finally
+                        D.Close()
+                      End Try
+                    End If
+                End Sub)
+            Assert.Empty(Boxes)
+            F.Close()
+        End Sub)
+        Assert.Equal({"1:7700000", "برگشت خورد"}, States)
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
