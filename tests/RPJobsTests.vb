@@ -460,6 +460,37 @@ Public Class RPJobsTests
         Assert.Equal({"1:7700000", "برگشت خورد"}, States)
     End Sub
 
+    ' The cheque printer's settings: a font size saved is what the settings show when opened again (the first size is put back after).
+    <Fact>
+    Public Sub ChequeSettingsKeepTheFontSizeSaved()
+        Dim Seen As New List(Of Integer), Opened = 0, First = -1
+        FromRibbon("پرداخت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.StrCheqDate.Text = "1405/10/20"
+            F.ntxtPrice.Value = 1000
+            Dim Boxes = Dialogs.Answering(Of Form)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+                Sub(D)
+                    If TypeOf D Is RP.FrmCheqPrint Then
+                        Dim P = CType(D, RP.FrmCheqPrint)
+                        P.BeginInvoke(Sub()
+                                          Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                          Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                          P.Close()
+                                      End Sub)
+                    ElseIf TypeOf D Is RP.frmCheqSetting Then
+                        Dim Size = CType(Members.Field(D, "CMB_Size"), ComboBox)
+                        Opened += 1
+                        Seen.Add(Size.SelectedIndex)
+                        If Opened = 1 Then First = Size.SelectedIndex : Size.SelectedIndex = If(First = 1, 2, 1) Else Size.SelectedIndex = First
+                        D.BeginInvoke(Sub() CType(Members.Field(D, "BTN_Save"), Button).PerformClick())
+                    End If
+                End Sub)
+            Assert.Equal({"تغییرات با موفقیت انجام شد", "تغییرات با موفقیت انجام شد"}, Boxes)
+            F.Close()
+        End Sub)
+        Assert.Equal({First, If(First = 1, 2, 1)}, Seen)
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
