@@ -491,6 +491,50 @@ Public Class RPJobsTests
         Assert.Equal({First, If(First = 1, 2, 1)}, Seen)
     End Sub
 
+    ' The subsidiary ledger (frmAccObservView) as the trial balance's subsidiary tab opens it on its focused account: a receipt's line and its sums.
+    <Fact>
+    Public Sub SubsidiaryLedgerFromTheTrialBalanceListsTheReceiptsLine()
+        Seeded()
+        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9481 Delete From A_AstAccIdent Where AstAccCode = 61181 " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) Values (61181, N'درآمد خدمات آزمون', 611, 0) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9481, 1, N'درآمد خدمات', 61181)")
+        FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 440000
+            F.Branch.SelectedIndex = 0
+            Row(F, 9481, "مشتري نقدي", 440000, "خدمات پشتيباني")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Dim Lines As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "تراز حسابها")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim O = CType(M.MdiChildren.Single, Mali.frmAccOverView)
+                       O.SDocDate.Text = Pub1.curDate : O.EDocDate.Text = Pub1.curDate
+                       Dialogs.Answering(Sub() O.C1DockingTab2.SelectedIndex = 1)
+                       Assert.Empty(Dialogs.Answering(Sub() O.cmdFieldRet.PerformClick()))
+                       Dim V = CType(Members.Field(O, "_AstView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                       V.FocusedRowHandle = Enumerable.Range(0, V.RowCount).Single(Function(R) Convert.ToString(V.GetRowCellValue(R, "AccCode")) = "61181")
+                       Lines.AddRange(Dialogs.Answering(Of RP.frmAccObservView)(Sub() O.BtnAstBook.PerformClick(),
+                           Sub(L)
+                               Dim B = CType(Members.Field(L, "_AllTotalPageView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                               For R = 0 To B.RowCount - 1
+                                   Lines.Add(Convert.ToString(B.GetRowCellValue(R, "ArticleDesc")) & ":" & Convert.ToString(B.GetRowCellValue(R, "CredPrice")))
+                               Next
+                               Lines.Add(L.SumCredPrice.Text)
+                               L.Close()
+                           End Sub))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal({"خدمات پشتيباني:440000", "440,000"}, Lines)
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()

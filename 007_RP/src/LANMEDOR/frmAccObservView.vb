@@ -66,7 +66,8 @@ Partial Friend Class frmAccObservView
 
         'خواندن از جدول سیستم
         SystemID.DataSource = SQLLib.SelectX("SELECT  SysCode, SysDesc " & "FROM  Z_Systems " & "WHERE sysType IN (1, 2, 3, 4, 5, 8, 20) UNION " & "SELECT  - 1 AS SysCode, 'همه' AS SysDesc", Nothing, "syscode", True, 0, 200, False, False, 3600)
-        SystemID.SelectedValue = pSystemId
+        ' The code comes as text: it is selected as a value of the list's own type (Mono's list compares values by type).
+        SystemID.SelectedValue = Convert.ChangeType(pSystemId, CType(SystemID.DataSource, DataTable).Columns("SysCode").DataType)
         Opcode.SelectedValue = pOpCode
         ArticleDesc.Text = pArticleDesc
         DetailDesc.Text = pDetailDesc
