@@ -176,6 +176,7 @@ CREATE TABLE R_RPStatus (
     StrStatusDate nvarchar(10) NULL,
     DetailCode int NULL,
     StatusSerial int NULL,
+    DocYear nvarchar(4) NULL,
     TempDocNo int NULL,
     idAutoDoc int NULL
 )

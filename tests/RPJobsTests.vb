@@ -535,6 +535,28 @@ Public Class RPJobsTests
         Assert.Equal({"خدمات پشتيباني:440000", "440,000"}, Lines)
     End Sub
 
+    ' A received cheque deleted from its screen (toolbar "حذف", confirmed) leaves no voucher, rows or status behind.
+    <Fact>
+    Public Sub ReceivedChequeDeletedTakesItsVoucherWithIt()
+        Seeded()
+        FromRibbon("دريافت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 615000
+            F.CheqNo.Text = "940801"
+            F.SerialNo.Text = "9988776600940801"
+            F.StrCheqDate.Text = "1405/12/10"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 615000, "چك اقساط")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Dim Id = TestDb.Scalar("Select idRP From RecPay Where DevID = 1 And CheqNo = 940801")
+            Dim Auto = TestDb.Scalar("Select idAutoDoc From RecPay Where idRP = " & Id)
+            Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto)))
+            Assert.Equal({"آيا مطمئن به حذف هستيد ؟", ".حذف انجام شد"}, SayingYes(Sub() F.TlbDel.PerformClick()))
+            Assert.Equal("0 0 0 0", String.Join(" ", SQLLib.SelectX("Select (Select Count(*) From RecPay Where idRP = " & Id & "), (Select Count(*) From RecPayItem Where idRP = " & Id & "), " &
+                                                                    "(Select Count(*) From R_RPStatus Where idRP = " & Id & "), (Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto & ")").Rows(0).ItemArray))
+        End Sub)
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()

@@ -34,7 +34,8 @@ Partial Friend Class frmRecPay_new
     Private Sub SetState(ByRef n_state As Short)
         Dim ErrorMessage As String
         Dim errStyle As MsgBoxStyle
-        Dim curStatus As String
+        ' Kept as the list's own value, so setting it back selects the same status (Mono's list matches values by type).
+        Dim curStatus As Object
         Dim ErrState As Short
         ' Requesting the state the form is already in returns here, so neither the field switching
         ' nor the status reload below runs again.
