@@ -417,6 +417,146 @@ Public Class RPJobsTests
         Assert.Equal(9461, CInt(TestDb.Scalar("Select TGCode From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461")))
     End Sub
 
+    ' The cheque printer's list (its report button): the cheque just printed is found by its payee and marked bounced.
+    ' The list is the printer's own file (data, beside the program), kept from run to run: the payee is one of this run.
+    <Fact>
+    Public Sub PrintedChequeIsListedByItsPayeeAndItsStateIsSet()
+        Dim States As New List(Of String), Payee = "شركت آزمون چاپ " & Environment.TickCount
+        FromRibbon("پرداخت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.StrCheqDate.Text = "1405/10/20"
+            F.ntxtPrice.Value = 7700000
+            F.CheqNo.Text = "940701"
+            F.DetailDesc1.Text = Payee
+            Dim Boxes = Dialogs.Answering(Of Form)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+                Sub(D)
+                    If TypeOf D Is RP.FrmCheqPrint Then
+                        Dim P = CType(D, RP.FrmCheqPrint)
+                        P.button1.PerformClick()
+                        Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text = "cheque.mrt").Close()
+                        P.BeginInvoke(Sub()
+                                          Members.Invoke(P.PIC_Report, "OnClick", EventArgs.Empty)
+                                          P.Close()
+                                      End Sub)
+                    ElseIf TypeOf D Is RP.frmChequePrintRep Then
+                      Try
+                        Dim Grid = CType(Members.Field(D, "_DGV_Report"), DataGridView)
+                        CType(Members.Field(D, "_TXT_VajhSearch"), TextBox).Text = Payee
+                        States.Add(Grid.RowCount & ":" & Convert.ToString(Grid.Rows(0).Cells("mablagh").Value))
+                        Members.Invoke(Members.Field(D, "_PIC_SetState"), "OnClick", EventArgs.Empty)
+                        CType(Members.Field(D, "_CMB_State"), ComboBox).SelectedIndex = 1
+                        CType(Members.Field(D, "_BTN_SetState"), Button).PerformClick()
+                        States.Add(Convert.ToString(Grid.Rows(0).Cells("state").Value))
+                      Catch Ex As Exception
+                        States.Add(Ex.ToString)
+                      Finally
+                        D.Close()
+                      End Try
+                    End If
+                End Sub)
+            Assert.Empty(Boxes)
+            F.Close()
+        End Sub)
+        Assert.Equal({"1:7700000", "برگشت خورد"}, States)
+    End Sub
+
+    ' The cheque printer's settings: a font size saved is what the settings show when opened again (the first size is put back after).
+    <Fact>
+    Public Sub ChequeSettingsKeepTheFontSizeSaved()
+        Dim Seen As New List(Of Integer), Opened = 0, First = -1
+        FromRibbon("پرداخت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.StrCheqDate.Text = "1405/10/20"
+            F.ntxtPrice.Value = 1000
+            Dim Boxes = Dialogs.Answering(Of Form)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+                Sub(D)
+                    If TypeOf D Is RP.FrmCheqPrint Then
+                        Dim P = CType(D, RP.FrmCheqPrint)
+                        P.BeginInvoke(Sub()
+                                          Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                          Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                          P.Close()
+                                      End Sub)
+                    ElseIf TypeOf D Is RP.frmCheqSetting Then
+                        Dim Size = CType(Members.Field(D, "CMB_Size"), ComboBox)
+                        Opened += 1
+                        Seen.Add(Size.SelectedIndex)
+                        If Opened = 1 Then First = Size.SelectedIndex : Size.SelectedIndex = If(First = 1, 2, 1) Else Size.SelectedIndex = First
+                        D.BeginInvoke(Sub() CType(Members.Field(D, "BTN_Save"), Button).PerformClick())
+                    End If
+                End Sub)
+            Assert.Equal({"تغییرات با موفقیت انجام شد", "تغییرات با موفقیت انجام شد"}, Boxes)
+            F.Close()
+        End Sub)
+        Assert.Equal({First, If(First = 1, 2, 1)}, Seen)
+    End Sub
+
+    ' The subsidiary ledger (frmAccObservView) as the trial balance's subsidiary tab opens it on its focused account: a receipt's line and its sums.
+    <Fact>
+    Public Sub SubsidiaryLedgerFromTheTrialBalanceListsTheReceiptsLine()
+        Seeded()
+        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9481 Delete From A_AstAccIdent Where AstAccCode = 61181 " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) Values (61181, N'درآمد خدمات آزمون', 611, 0) " &
+                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9481, 1, N'درآمد خدمات', 61181)")
+        FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 440000
+            F.Branch.SelectedIndex = 0
+            Row(F, 9481, "مشتري نقدي", 440000, "خدمات پشتيباني")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Dim Lines As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "تراز حسابها")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim O = CType(M.MdiChildren.Single, Mali.frmAccOverView)
+                       O.SDocDate.Text = Pub1.curDate : O.EDocDate.Text = Pub1.curDate
+                       Dialogs.Answering(Sub() O.C1DockingTab2.SelectedIndex = 1)
+                       Assert.Empty(Dialogs.Answering(Sub() O.cmdFieldRet.PerformClick()))
+                       Dim V = CType(Members.Field(O, "_AstView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                       V.FocusedRowHandle = Enumerable.Range(0, V.RowCount).Single(Function(R) Convert.ToString(V.GetRowCellValue(R, "AccCode")) = "61181")
+                       Lines.AddRange(Dialogs.Answering(Of RP.frmAccObservView)(Sub() O.BtnAstBook.PerformClick(),
+                           Sub(L)
+                               Dim B = CType(Members.Field(L, "_AllTotalPageView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                               For R = 0 To B.RowCount - 1
+                                   Lines.Add(Convert.ToString(B.GetRowCellValue(R, "ArticleDesc")) & ":" & Convert.ToString(B.GetRowCellValue(R, "CredPrice")))
+                               Next
+                               Lines.Add(L.SumCredPrice.Text)
+                               L.Close()
+                           End Sub))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal({"خدمات پشتيباني:440000", "440,000"}, Lines)
+    End Sub
+
+    ' A received cheque deleted from its screen (toolbar "حذف", confirmed) leaves no voucher, rows or status behind.
+    <Fact>
+    Public Sub ReceivedChequeDeletedTakesItsVoucherWithIt()
+        Seeded()
+        FromRibbon("دريافت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 615000
+            F.CheqNo.Text = "940801"
+            F.SerialNo.Text = "9988776600940801"
+            F.StrCheqDate.Text = "1405/12/10"
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 615000, "چك اقساط")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Dim Id = TestDb.Scalar("Select idRP From RecPay Where DevID = 1 And CheqNo = 940801")
+            Dim Auto = TestDb.Scalar("Select idAutoDoc From RecPay Where idRP = " & Id)
+            Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto)))
+            Assert.Equal({"آيا مطمئن به حذف هستيد ؟", ".حذف انجام شد"}, SayingYes(Sub() F.TlbDel.PerformClick()))
+            Assert.Equal("0 0 0 0", String.Join(" ", SQLLib.SelectX("Select (Select Count(*) From RecPay Where idRP = " & Id & "), (Select Count(*) From RecPayItem Where idRP = " & Id & "), " &
+                                                                    "(Select Count(*) From R_RPStatus Where idRP = " & Id & "), (Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto & ")").Rows(0).ItemArray))
+        End Sub)
+    End Sub
+
     Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
