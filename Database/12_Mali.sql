@@ -75,7 +75,7 @@ CREATE TABLE A_preAccDocItems (
 )
 GO
 CREATE TABLE A_ArticleIdent (
-    ArticleCode int NOT NULL PRIMARY KEY,
+    ArticleCode int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ArticleDesc nvarchar(500) NOT NULL
 )
 GO

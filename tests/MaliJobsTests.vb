@@ -332,4 +332,30 @@ Public Class MaliJobsTests
             NoVouchers()
         End Try
     End Sub
+    ' The standard line texts: two typed into the list's new row are saved (the list is rewritten), and the screen shows them when opened again.
+    <Fact>
+    Public Sub StandardLineTextsAreSaved()
+        Dim Old As DataTable = Nothing
+        Ui.Run(Sub() Old = SQLLib.SelectX("Select ArticleDesc From A_ArticleIdent"))
+        Try
+            FromRibbon("معرفي آرتيكل سند", Sub(F)
+                Dim A = CType(F, Mali.frmDocArticle)
+                For Each T In {"بابت خريد نقدي", "بابت فروش نسيه"}
+                    If A.dgArticle.Rows > 1 Then A.dgArticle.Select(A.dgArticle.Rows - 1, 0)
+                    Key(A.dgArticle, Keys.Down)
+                    Typed(A.dgArticle, A.dgArticle.Rows - 1, 0, T)
+                Next
+                Assert.Empty(Yes(Sub() A.cmdOk.PerformClick()))
+            End Sub)
+            FromRibbon("معرفي آرتيكل سند", Sub(F)
+                Dim A = CType(F, Mali.frmDocArticle)
+                Assert.Equal({"بابت خريد نقدي", "بابت فروش نسيه"}, Rows(A.dgArticle, 0).Where(Function(T) T.StartsWith("بابت")).ToArray())
+            End Sub)
+            Dim N As Integer
+            Ui.Run(Sub() N = CInt(TestDb.Scalar("Select Count(*) From A_ArticleIdent")))
+            Assert.Equal(Old.Rows.Count + 2, N)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_ArticleIdent Where ArticleDesc Like N'بابت%'"))
+        End Try
+    End Sub
 End Class

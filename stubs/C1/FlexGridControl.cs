@@ -625,7 +625,8 @@ namespace C1.Win.C1FlexGrid
         protected override void OnKeyDown(KeyEventArgs e) { base.OnKeyDown(e); if (!e.Handled) Navigate(e); }
         void Navigate(KeyEventArgs e)
         {
-            if (row < 0) return;
+            // An empty list that takes new rows: Down starts its first row.
+            if (row < 0) { if (e.KeyCode == Keys.Down && AllowAddNew && AllowEditing && AddNewRow() && rows.Count > rows.Fixed) Select(rows.Count - 1, Math.Max(col, cols.Fixed)); return; }
             int r = row, c = col; bool ext = e.Shift && SelectionMode != SelectionModeEnum.Cell;
             int rs = ext ? rowSel : row, cs = ext ? colSel : col;
             switch (e.KeyCode)
