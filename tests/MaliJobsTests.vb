@@ -358,4 +358,28 @@ Public Class MaliJobsTests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_ArticleIdent Where ArticleDesc Like N'بابت%'"))
         End Try
     End Sub
+    ' The subsidiary mapping: an alternate account that does not exist is refused and cleared; 11301 with class 1 and detail 1001 mapped to 11101 is saved and shown again.
+    <Fact>
+    Public Sub SubsidiaryMappingIsSaved()
+        Try
+            FromRibbon("نگاشت معين", Sub(F)
+                Dim A = CType(F, Mali.frmAstMap)
+                Key(A.flxAst, Keys.Insert)
+                Assert.Equal(2, A.flxAst.Rows)
+                Assert.Empty(Yes(Sub()
+                                     Typed(A.flxAst, 1, 1, "11301") : Typed(A.flxAst, 1, 2, "1") : Typed(A.flxAst, 1, 3, "1001")
+                                 End Sub))
+                Assert.Equal({"كد معين مورد نظر پيدا نشد"}, Yes(Sub() Typed(A.flxAst, 1, 4, "99999")))
+                Assert.Equal("", A.flxAst.TextMatrix(1, 4))
+                Typed(A.flxAst, 1, 4, "11101")
+                Assert.Equal({"تغييرات ثبت شد."}, Yes(Sub() A._cmdAction_1.PerformClick()))
+                Assert.Equal({"11301 1 1001 11101"}, Rows(A.flxAst, 1, 2, 3, 4))
+            End Sub)
+            Dim R As String = Nothing
+            Ui.Run(Sub() R = String.Join(" ", SQLLib.SelectX("Select AstCode, DetailClass, Detailcode, Alternate From A_AstMap").Rows(0).ItemArray))
+            Assert.Equal("11301 1 1001 11101", R)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_AstMap Where AstCode = 11301 And Alternate = 11101"))
+        End Try
+    End Sub
 End Class
