@@ -414,6 +414,29 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @AstAccCode AND @Bal <> 0
 UPDATE A_FinancYearInf SET CloseDocNo = @No WHERE FinancYear = @FinancYear
 SELECT @No AS closeDocNo
 GO
+-- The accumulated P&L voucher (frmSoodZianAnbashteDoc, DocOpCode 702) of @FinancYear on @DocDate: the balance of @AstAccCode over the vouchers
+-- dated @FromDate..@ToDate reversed and carried to @AnbashteAst, on the earlier number @DocNo (replaced) or the next one. Returns closeDocNo, 0 when
+-- the account has no balance in the range.
+CREATE PROCEDURE A_spSoodZianAnbashteDoc @FinancYear nvarchar(4), @AstAccCode int, @DocDate int, @UserCode int, @DocNo int, @FromDate int, @ToDate int, @AnbashteAst int
+AS
+DECLARE @No int, @Desc nvarchar(500), @Bal decimal(18,0)
+IF @DocNo > 0 EXEC A_spDeleteDoc @FinancYear, @DocNo
+SET @No = @DocNo
+IF @No <= 0 SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+SELECT @Bal = ISNULL(SUM(DebtPrice - CredPrice), 0) FROM A_vwAccItems WHERE FinancYear = @FinancYear AND AstAccCode = @AstAccCode AND DocDate BETWEEN @FromDate AND @ToDate
+IF @Bal = 0
+BEGIN
+    SELECT 0 AS closeDocNo
+    RETURN
+END
+SET @Desc = N'سود و زيان انباشته سال ' + @FinancYear
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, UserCode, DocOpCode) VALUES (@FinancYear, @No, @Desc, @DocDate, dbo.NtoD(@DocDate), 1, @UserCode, 702)
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, A.TotalAccCode, @AstAccCode, @Desc, CASE WHEN @Bal < 0 THEN -@Bal ELSE 0 END, CASE WHEN @Bal > 0 THEN @Bal ELSE 0 END FROM A_AstAccIdent A WHERE A.AstAccCode = @AstAccCode
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, A.TotalAccCode, @AnbashteAst, @Desc, CASE WHEN @Bal > 0 THEN @Bal ELSE 0 END, CASE WHEN @Bal < 0 THEN -@Bal ELSE 0 END FROM A_AstAccIdent A WHERE A.AstAccCode = @AnbashteAst
+SELECT @No AS closeDocNo
+GO
 -- The closing voucher of @FinancYear (every account's balance of the year reversed, on @EDate) and the opening voucher of the next year
 -- (the same balances brought in, on @SDate), on the earlier numbers @EDocNo/@SDocNo (replaced) or the next ones; the years keep them as
 -- EndDocNo/StartDocNo. Returns EndDocNo and StartDocNo, 0 when no account has a balance. The last argument (150000 from the caller) is not used.

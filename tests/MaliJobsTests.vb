@@ -382,4 +382,34 @@ Public Class MaliJobsTests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_AstMap Where AstCode = 11301 And Alternate = 11101"))
         End Try
     End Sub
+    ' The accumulated P&L voucher: without an account it is refused; the sales of 1405/02/10-11 (12,000,000 credit) go to 31101 on a voucher of op code 702,
+    ' whose number the screen then shows.
+    <Fact>
+    Public Sub AccumulatedProfitAndLossVoucherCarriesTheBalance()
+        TwoVouchers()
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 311, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 311) " &
+                                     "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'سود و زيان انباشته', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101)"))
+        Dim No As Integer = 0
+        Try
+            FromRibbon("سند سود و زيان انباشته", Sub(F)
+                Dim S = CType(F, Mali.frmSoodZianAnbashteDoc)
+                S.AstAccCode.Text = ""
+                Assert.Equal({"كد معين را وارد كنيد"}, Yes(Sub() S.cmdSave.PerformClick()))
+                S.AstAccCode.Text = "61101" : Members.Invoke(S.AstAccCode, "OnLeave", EventArgs.Empty)
+                S.AstAccAnbashteCode.Text = "31101" : Members.Invoke(S.AstAccAnbashteCode, "OnLeave", EventArgs.Empty)
+                Assert.Equal("سود و زيان انباشته", S.AstAccAnbashteDesc.Text)
+                S.EDocDate.Text = "1405/02/12" : S.MskFromDate.Text = "1405/02/10" : S.MskToDate.Text = "1405/02/11"
+                Assert.Equal({"آيا مطمئن هستيد؟", "اتمام عمليات"}, Yes(Sub() S.cmdSave.PerformClick()))
+                No = CInt(S.EDocNo.Text)
+            End Sub)
+            Dim R As String() = Nothing
+            Ui.Run(Sub() R = SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By AstAccCode").Rows.Cast(Of DataRow).
+                             Select(Function(X) CStr(X(0) & " " & Val(CStr(X(1))) & " " & Val(CStr(X(2))))).ToArray())
+            Assert.Equal({"31101 0 12000000", "61101 12000000 0"}, R)
+            Ui.Run(Sub() Assert.Equal(702, CInt(TestDb.Scalar("Select DocOpCode From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No))))
+        Finally
+            NoVouchers()
+            If No > 0 Then Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No))
+        End Try
+    End Sub
 End Class
