@@ -338,6 +338,19 @@ FROM A_vwAccItems V INNER JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
 WHERE V.DocDate BETWEEN @SDate AND @EDate AND V.DetailAccCode = @DetailAccCode
 GROUP BY A.AstAccCode, A.AstAccDesc, A.AccCondition ORDER BY A.AstAccCode
 GO
+-- The balance tree (frmDocument): each general / subsidiary / detail account's balance (credit minus debit) over the vouchers dated
+-- @FromDate..@ToDate; @AllDoc 1 every voucher, 0 the permanent ones.
+CREATE FUNCTION dbo.A_fnDocumentBalance (@FromDate int, @ToDate int, @AllDoc int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT T.TotalAccCode, T.TotalAccDesc, A.AstAccCode, A.AstAccDesc, V.DetailAccCode, D.DetailAccDesc, SUM(V.CredPrice - V.DebtPrice) AS Remained
+FROM A_vwAccItems V INNER JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode INNER JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
+    LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = V.DetailAccCode
+WHERE V.DocDate BETWEEN @FromDate AND @ToDate AND (@AllDoc = 1 OR V.AlDocNo > 0)
+GROUP BY T.TotalAccCode, T.TotalAccDesc, A.AstAccCode, A.AstAccDesc, V.DetailAccCode, D.DetailAccDesc
+)
+GO
 -- Detail accounts with their class and approval flag, as frmOkDetail lists them.
 CREATE VIEW a_vwdetailident
 AS

@@ -412,4 +412,21 @@ Public Class MaliJobsTests
             If No > 0 Then Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No))
         End Try
     End Sub
+    ' The balance tree of 1405/02/10-11: each detail line's balance with its side, under the general and subsidiary totals.
+    <Fact>
+    Public Sub BalanceTreeShowsEachAccountsBalance()
+        TwoVouchers()
+        Try
+            FromRibbon("تراز درختي", Sub(F)
+                Dim D = CType(F, Mali.frmDocument)
+                D.SDocDate.Text = "1405/02/10" : D.EDocDate.Text = "1405/02/11"
+                Assert.Empty(Yes(Sub() D._cmdAction_0.PerformClick()))
+                Dim All = Rows(D.flxBalance, 0, 2, 4, 6)
+                Assert.Equal({"11101 1001 5000000بد", "11301 1001 7000000بد", "61101 1001 12000000بس"}, Rows(D.flxBalance, 2, 4, 6).Where(Function(R) R.Contains(" 1001 ")).ToArray())
+                Assert.Contains(All, Function(R) R.Contains("تراز معين : 61101") AndAlso R.EndsWith("12000000بس"))
+            End Sub)
+        Finally
+            NoVouchers()
+        End Try
+    End Sub
 End Class

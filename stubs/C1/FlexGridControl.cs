@@ -951,7 +951,7 @@ namespace C1.Win.C1FlexGrid
                 }
                 int gc = groupFrom >= 0 ? Math.Min(groupFrom, groupTo) : Math.Max(cols.Fixed, Tree.Column);
                 var gv = groupFrom >= 0 ? GetDataDisplay(group[0].index, gc) : "";
-                var cap = caption == null ? (groupFrom >= 0 ? gv : "Grand Total") : caption.Contains("{0}") ? string.Format(caption, gv) : caption;
+                var cap = caption == null ? (groupFrom >= 0 ? gv : "Grand Total") : caption.Contains("{0}") ? string.Format(caption, gv) : caption.Replace("%s", gv); // "%s" is the classic (VSFlexGrid) placeholder
                 if (gc >= 0 && gc < cols.Count) node.data[cols[gc]] = cap;
                 object agg = null;
                 if (f != AggregateEnum.None && totalOn >= 0) { agg = Calc(f, vals, count); node.data[cols[totalOn]] = agg; }
