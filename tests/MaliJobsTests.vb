@@ -429,4 +429,17 @@ Public Class MaliJobsTests
             NoVouchers()
         End Try
     End Sub
+    ' The voucher transfer opens without an error: the network's servers list this one (its SQL Server Browser answer), and connecting to it lists its databases.
+    <Fact>
+    Public Sub VoucherTransferListsTheServersAndTheirDatabases()
+        FromRibbon("انتقال اسناد حسابداري", Sub(F)
+            Dim T = CType(F, Mali.frmTransfereAcc)
+            Dim Me_ = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT")
+            Assert.Contains(Me_, T.comServers.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+            T.comServers.Text = Me_ : T.txtLogin.Text = "admin" : T.txtPassword.Text = "admin"
+            Assert.Empty(Yes(Sub() T.cmdConnect.PerformClick()))
+            Assert.Contains("misdb", T.comDestination.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+            Assert.Equal(Pub1.objConnect.DatabaseName, T.txtSource.Text)
+        End Sub)
+    End Sub
 End Class

@@ -1381,6 +1381,7 @@ class Engine
         F("tsql_sign", a => a[0] == null ? null : (long)Math.Sign(Conv.ToDouble(a[0])));
         F("tsql_dbname", a => DbName, false);
         F("tsql_schema", a => "dbo");
+        F("tsql_is_srvrolemember", a => 1L, false); // no server roles here: every login may do everything, as a sysadmin
         F("tsql_user", a => User, false);
         F("tsql_host", a => Environment.MachineName, false);
         F("tsql_app", a => "", false);

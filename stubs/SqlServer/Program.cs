@@ -28,6 +28,7 @@ static class Program
         Directory.CreateDirectory(DataDir);
         var l = new TcpListener(IPAddress.Loopback, port);
         l.Start();
+        new Thread(() => Browser(port)) { IsBackground = true }.Start();
         Console.WriteLine($"SQL Server stand-in listening on 127.0.0.1:{port}, data {DataDir}, schema {SchemaDir}");
         while (true)
         {
@@ -35,6 +36,27 @@ static class Program
             c.NoDelay = true;
             new Thread(() => new TdsSession(c).Run()) { IsBackground = true }.Start();
         }
+    }
+
+    // The SQL Server Browser's answer on UDP 1434 (shared with other instances on this machine), so that a client listing the
+    // servers of the network (SQL-DMO ListAvailableSQLServers) finds this one with its TCP port, under the address it listens on.
+    static void Browser(int port)
+    {
+        try
+        {
+            using var u = new UdpClient();
+            u.Client.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, true);
+            u.Client.Bind(new IPEndPoint(IPAddress.Any, 1434));
+            var text = Encoding.ASCII.GetBytes($"ServerName;127.0.0.1;InstanceName;MSSQLSERVER;IsClustered;No;Version;10.50.1600.1;tcp;{port};;");
+            var reply = new byte[] { 5, (byte)text.Length, (byte)(text.Length >> 8) }.Concat(text).ToArray();
+            while (true)
+            {
+                var from = new IPEndPoint(IPAddress.Any, 0);
+                var b = u.Receive(ref from);
+                if (b.Length > 0 && (b[0] == 2 || b[0] == 3)) u.Send(reply, reply.Length, from);
+            }
+        }
+        catch (SocketException) { }
     }
 
     static string RepoRoot()

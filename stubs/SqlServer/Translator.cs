@@ -172,7 +172,7 @@ class Translator
         ["scope_identity"] = "last_insert_rowid", ["ident_current"] = "tsql_ident_current", ["concat"] = "tsql_concat", ["count_big"] = "count",
         ["error_message"] = "tsql_error_message", ["error_number"] = "tsql_error_number", ["error_severity"] = "tsql_error_severity", ["error_state"] = "tsql_error_state",
         ["error_line"] = "tsql_error_line", ["error_procedure"] = "tsql_error_procedure", ["col_length"] = "tsql_col_length", ["objectproperty"] = "tsql_objectproperty", ["rtrim"] = "rtrim", ["ltrim"] = "ltrim",
-        ["eomonth"] = "tsql_eomonth", ["format"] = "tsql_format", ["quotename"] = "tsql_quotename", ["square"] = "tsql_square",
+        ["is_srvrolemember"] = "tsql_is_srvrolemember", ["eomonth"] = "tsql_eomonth", ["format"] = "tsql_format", ["quotename"] = "tsql_quotename", ["square"] = "tsql_square",
     };
 
     public static List<Node> Build(List<Tok> ts, int from, int to)

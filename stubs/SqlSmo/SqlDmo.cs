@@ -41,14 +41,16 @@ namespace SQLDMO
                         foreach (var inst in Encoding.ASCII.GetString(b, 3, b.Length - 3).Split(new[] { ";;" }, StringSplitOptions.RemoveEmptyEntries))
                         {
                             var f = inst.Split(';');
-                            string server = null, name = null;
+                            string server = null, name = null, tcp = null;
                             for (int i = 0; i + 1 < f.Length; i += 2)
                             {
                                 if (f[i] == "ServerName") server = f[i + 1];
                                 if (f[i] == "InstanceName") name = f[i + 1];
+                                if (f[i] == "tcp") tcp = f[i + 1];
                             }
                             if (server == null) continue;
-                            var s = name == null || name == "MSSQLSERVER" ? server : server + "\\" + name;
+                            // A default instance on another port than 1433 is reached by that port.
+                            var s = name == null || name == "MSSQLSERVER" ? (tcp == null || tcp == "1433" ? server : server + "," + tcp) : server + "\\" + name;
                             if (!res.Contains(s)) res.Add(s);
                         }
                     }
