@@ -382,13 +382,13 @@ Public Class MaliJobsTests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_AstMap Where AstCode = 11301 And Alternate = 11101"))
         End Try
     End Sub
-    ' The accumulated P&L voucher: without an account it is refused; the sales of 1405/02/10-11 (12,000,000 credit) go to 31101 on a voucher of op code 702,
+    ' The accumulated P&L voucher: without an account it is refused; the sales of 1405/02/10-11 (12,000,000 credit) go to 39901 on a voucher of op code 702,
     ' whose number the screen then shows.
     <Fact>
     Public Sub AccumulatedProfitAndLossVoucherCarriesTheBalance()
         TwoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 311, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 311) " &
-                                     "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'سود و زيان انباشته', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101)"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 399, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 399) " &
+                                     "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 39901, N'سود و زيان انباشته', 399 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 39901)"))
         Dim No As Integer = 0
         Try
             FromRibbon("سند سود و زيان انباشته", Sub(F)
@@ -396,7 +396,7 @@ Public Class MaliJobsTests
                 S.AstAccCode.Text = ""
                 Assert.Equal({"كد معين را وارد كنيد"}, Yes(Sub() S.cmdSave.PerformClick()))
                 S.AstAccCode.Text = "61101" : Members.Invoke(S.AstAccCode, "OnLeave", EventArgs.Empty)
-                S.AstAccAnbashteCode.Text = "31101" : Members.Invoke(S.AstAccAnbashteCode, "OnLeave", EventArgs.Empty)
+                S.AstAccAnbashteCode.Text = "39901" : Members.Invoke(S.AstAccAnbashteCode, "OnLeave", EventArgs.Empty)
                 Assert.Equal("سود و زيان انباشته", S.AstAccAnbashteDesc.Text)
                 S.EDocDate.Text = "1405/02/12" : S.MskFromDate.Text = "1405/02/10" : S.MskToDate.Text = "1405/02/11"
                 Assert.Equal({"آيا مطمئن هستيد؟", "اتمام عمليات"}, Yes(Sub() S.cmdSave.PerformClick()))
@@ -405,7 +405,7 @@ Public Class MaliJobsTests
             Dim R As String() = Nothing
             Ui.Run(Sub() R = SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By AstAccCode").Rows.Cast(Of DataRow).
                              Select(Function(X) CStr(X(0) & " " & Val(CStr(X(1))) & " " & Val(CStr(X(2))))).ToArray())
-            Assert.Equal({"31101 0 12000000", "61101 12000000 0"}, R)
+            Assert.Equal({"39901 0 12000000", "61101 12000000 0"}, R)
             Ui.Run(Sub() Assert.Equal(702, CInt(TestDb.Scalar("Select DocOpCode From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No))))
         Finally
             NoVouchers()
@@ -440,6 +440,34 @@ Public Class MaliJobsTests
             Assert.Empty(Yes(Sub() T.cmdConnect.PerformClick()))
             Assert.Contains("misdb", T.comDestination.Items.Cast(Of Object).Select(Function(O) CStr(O)))
             Assert.Equal(Pub1.objConnect.DatabaseName, T.txtSource.Text)
+        End Sub)
+    End Sub
+    ' The approval screen's description search opens on the focused account's description; with a text no account has, OK hands nothing back,
+    ' a part of the description lists the account and OK hands its code back.
+    <Fact>
+    Public Sub DetailSearchedByDescriptionFromTheApproval()
+        FromRibbon("تاييد حساب تفصيل", Sub(F)
+            Dim O = CType(F, Mali.frmOkDetail)
+            O.AllDetail.Checked = True : O.OkFlag(2).Checked = True
+            O.cmdok.PerformClick()
+            O.fgList.Select(Enumerable.Range(1, O.fgList.Rows - 1).Single(Function(R) O.fgList.TextMatrix(R, 1) = "1001"), 1)
+            O._Toolbar1_Button2.PerformClick()
+            Dim S = Application.OpenForms.OfType(Of Mali.frmDescSearchForOK).Single
+            Try
+                Application.DoEvents()
+                Assert.Equal("انبار مركزي", S.Description.Text)
+                S.Description.Text = "ناموجود"
+                Assert.Empty(Yes(Sub() S.cmdOk.PerformClick()))
+                Assert.True(S.Visible)
+                Assert.Equal(0, CInt(InvAcc.Dsc_Srch.fvpCode))
+                S.Description.Text = "مركزي"
+                Assert.Contains(1001, S.AdcHelpSource.Cast(Of DataRowView).Select(Function(R) CInt(R("DetailAccCode"))))
+                S.AdcHelpSource.Position = S.AdcHelpSource.Find("DetailAccCode", 1001)
+                S.cmdOk.PerformClick()
+                Assert.Equal({"1001", "انبار مركزي"}, {CStr(InvAcc.Dsc_Srch.fvpCode), CStr(InvAcc.Dsc_Srch.fvpDesc)})
+            Finally
+                S.Close()
+            End Try
         End Sub)
     End Sub
 End Class
