@@ -169,6 +169,16 @@ Public Class MaliJobsTests
                 Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
                 Assert.Equal({(Al + 1) & " 9931 1405/01/05", (Al + 2) & " 9932 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
                 Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
+                ' The total voucher's items: each general account's debit and credit (lines typed by hand carry only their subsidiary account).
+                T.cmdshowtot.PerformClick()
+                Dim I = Application.OpenForms.OfType(Of Mali.frmTotDocItem).Single
+                Try
+                    Dim G = I.Controls.OfType(Of DataGridView).Single
+                    Assert.Equal({Tot & " 111 2000000 0", Tot & " 611 0 2000000"}, CType(G.DataSource, DataTable).Rows.Cast(Of DataRow).Where(Function(R) CInt(R(0)) = Tot).
+                                 Select(Function(R) CStr(R(0) & " " & R(1) & " " & Val(CStr(R(3))) & " " & Val(CStr(R(4))))).ToArray())
+                Finally
+                    I.Close()
+                End Try
             End Sub)
             Assert.Equal({"9931 " & (Al + 1) & " " & Tot, "9932 " & (Al + 2) & " " & Tot, "9933 0 0"}, Numbers())
             FromRibbon("برگشت دفاتر قانوني", Sub(F)

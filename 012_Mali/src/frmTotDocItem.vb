@@ -13,9 +13,9 @@ Friend Class frmTotDocItem
 
     Private Sub frmTotDocItem_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim Cmd As New SqlClient.SqlCommand("SELECT D.TotalDocNo AS [شماره سند كل], AI.TotalAccCode AS [كد كل], T.TotalAccDesc AS [شرح كل], SUM(AI.DebtPrice) AS [بدهكار], SUM(AI.CredPrice) AS [بستانكار]" & _
-            " FROM A_AccDocItems AI INNER JOIN A_AccDocuments D ON D.FinancYear = AI.FinancYear AND D.TempDocNo = AI.TempDocNo LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = AI.TotalAccCode" & _
+            " FROM A_vwAccItems AI INNER JOIN A_AccDocuments D ON D.FinancYear = AI.FinancYear AND D.TempDocNo = AI.TempDocNo LEFT JOIN A_TotalAccIdent T ON T.TotalAccCode = AI.TotalAccCode" & _
             " WHERE AI.FinancYear = @FinancYear AND D.TotalDocNo > 0 GROUP BY D.TotalDocNo, AI.TotalAccCode, T.TotalAccDesc ORDER BY D.TotalDocNo, AI.TotalAccCode", Pub1.MyCn)
-        Cmd.Parameters.AddWithValue("@FinancYear", Val(Pub1.objYear.Financyear))
+        Cmd.Parameters.AddWithValue("@FinancYear", Pub1.objYear.Financyear)
         Dim Dt As New DataTable
         Call New SqlClient.SqlDataAdapter(Cmd).Fill(Dt)
         grdItems.DataSource = Dt
