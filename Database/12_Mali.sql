@@ -75,7 +75,7 @@ CREATE TABLE A_preAccDocItems (
 )
 GO
 CREATE TABLE A_ArticleIdent (
-    ArticleCode int NOT NULL PRIMARY KEY,
+    ArticleCode int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ArticleDesc nvarchar(500) NOT NULL
 )
 GO
@@ -338,6 +338,19 @@ FROM A_vwAccItems V INNER JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode
 WHERE V.DocDate BETWEEN @SDate AND @EDate AND V.DetailAccCode = @DetailAccCode
 GROUP BY A.AstAccCode, A.AstAccDesc, A.AccCondition ORDER BY A.AstAccCode
 GO
+-- The balance tree (frmDocument): each general / subsidiary / detail account's balance (credit minus debit) over the vouchers dated
+-- @FromDate..@ToDate; @AllDoc 1 every voucher, 0 the permanent ones.
+CREATE FUNCTION dbo.A_fnDocumentBalance (@FromDate int, @ToDate int, @AllDoc int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT T.TotalAccCode, T.TotalAccDesc, A.AstAccCode, A.AstAccDesc, V.DetailAccCode, D.DetailAccDesc, SUM(V.CredPrice - V.DebtPrice) AS Remained
+FROM A_vwAccItems V INNER JOIN A_AstAccIdent A ON A.AstAccCode = V.AstAccCode INNER JOIN A_TotalAccIdent T ON T.TotalAccCode = A.TotalAccCode
+    LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = V.DetailAccCode
+WHERE V.DocDate BETWEEN @FromDate AND @ToDate AND (@AllDoc = 1 OR V.AlDocNo > 0)
+GROUP BY T.TotalAccCode, T.TotalAccDesc, A.AstAccCode, A.AstAccDesc, V.DetailAccCode, D.DetailAccDesc
+)
+GO
 -- Detail accounts with their class and approval flag, as frmOkDetail lists them.
 CREATE VIEW a_vwdetailident
 AS
@@ -412,6 +425,29 @@ INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, Arti
 SELECT @FinancYear, @No, A.TotalAccCode, @AstAccCode, @Desc, CASE WHEN @Bal < 0 THEN -@Bal ELSE 0 END, CASE WHEN @Bal > 0 THEN @Bal ELSE 0 END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @AstAccCode AND @Bal <> 0
 UPDATE A_FinancYearInf SET CloseDocNo = @No WHERE FinancYear = @FinancYear
+SELECT @No AS closeDocNo
+GO
+-- The accumulated P&L voucher (frmSoodZianAnbashteDoc, DocOpCode 702) of @FinancYear on @DocDate: the balance of @AstAccCode over the vouchers
+-- dated @FromDate..@ToDate reversed and carried to @AnbashteAst, on the earlier number @DocNo (replaced) or the next one. Returns closeDocNo, 0 when
+-- the account has no balance in the range.
+CREATE PROCEDURE A_spSoodZianAnbashteDoc @FinancYear nvarchar(4), @AstAccCode int, @DocDate int, @UserCode int, @DocNo int, @FromDate int, @ToDate int, @AnbashteAst int
+AS
+DECLARE @No int, @Desc nvarchar(500), @Bal decimal(18,0)
+IF @DocNo > 0 EXEC A_spDeleteDoc @FinancYear, @DocNo
+SET @No = @DocNo
+IF @No <= 0 SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+SELECT @Bal = ISNULL(SUM(DebtPrice - CredPrice), 0) FROM A_vwAccItems WHERE FinancYear = @FinancYear AND AstAccCode = @AstAccCode AND DocDate BETWEEN @FromDate AND @ToDate
+IF @Bal = 0
+BEGIN
+    SELECT 0 AS closeDocNo
+    RETURN
+END
+SET @Desc = N'سود و زيان انباشته سال ' + @FinancYear
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, UserCode, DocOpCode) VALUES (@FinancYear, @No, @Desc, @DocDate, dbo.NtoD(@DocDate), 1, @UserCode, 702)
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, A.TotalAccCode, @AstAccCode, @Desc, CASE WHEN @Bal < 0 THEN -@Bal ELSE 0 END, CASE WHEN @Bal > 0 THEN @Bal ELSE 0 END FROM A_AstAccIdent A WHERE A.AstAccCode = @AstAccCode
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, A.TotalAccCode, @AnbashteAst, @Desc, CASE WHEN @Bal > 0 THEN @Bal ELSE 0 END, CASE WHEN @Bal < 0 THEN -@Bal ELSE 0 END FROM A_AstAccIdent A WHERE A.AstAccCode = @AnbashteAst
 SELECT @No AS closeDocNo
 GO
 -- The closing voucher of @FinancYear (every account's balance of the year reversed, on @EDate) and the opening voucher of the next year

@@ -169,6 +169,16 @@ Public Class MaliJobsTests
                 Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
                 Assert.Equal({(Al + 1) & " 9931 1405/01/05", (Al + 2) & " 9932 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
                 Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
+                ' The total voucher's items: each general account's debit and credit (lines typed by hand carry only their subsidiary account).
+                T.cmdshowtot.PerformClick()
+                Dim I = Application.OpenForms.OfType(Of Mali.frmTotDocItem).Single
+                Try
+                    Dim G = I.Controls.OfType(Of DataGridView).Single
+                    Assert.Equal({Tot & " 111 2000000 0", Tot & " 611 0 2000000"}, CType(G.DataSource, DataTable).Rows.Cast(Of DataRow).Where(Function(R) CInt(R(0)) = Tot).
+                                 Select(Function(R) CStr(R(0) & " " & R(1) & " " & Val(CStr(R(3))) & " " & Val(CStr(R(4))))).ToArray())
+                Finally
+                    I.Close()
+                End Try
             End Sub)
             Assert.Equal({"9931 " & (Al + 1) & " " & Tot, "9932 " & (Al + 2) & " " & Tot, "9933 0 0"}, Numbers())
             FromRibbon("برگشت دفاتر قانوني", Sub(F)
@@ -331,5 +341,143 @@ Public Class MaliJobsTests
         Finally
             NoVouchers()
         End Try
+    End Sub
+    ' The standard line texts: two typed into the list's new row are saved (the list is rewritten), and the screen shows them when opened again.
+    <Fact>
+    Public Sub StandardLineTextsAreSaved()
+        Dim Old As DataTable = Nothing
+        Ui.Run(Sub() Old = SQLLib.SelectX("Select ArticleDesc From A_ArticleIdent"))
+        Try
+            FromRibbon("معرفي آرتيكل سند", Sub(F)
+                Dim A = CType(F, Mali.frmDocArticle)
+                For Each T In {"بابت خريد نقدي", "بابت فروش نسيه"}
+                    If A.dgArticle.Rows > 1 Then A.dgArticle.Select(A.dgArticle.Rows - 1, 0)
+                    Key(A.dgArticle, Keys.Down)
+                    Typed(A.dgArticle, A.dgArticle.Rows - 1, 0, T)
+                Next
+                Assert.Empty(Yes(Sub() A.cmdOk.PerformClick()))
+            End Sub)
+            FromRibbon("معرفي آرتيكل سند", Sub(F)
+                Dim A = CType(F, Mali.frmDocArticle)
+                Assert.Equal({"بابت خريد نقدي", "بابت فروش نسيه"}, Rows(A.dgArticle, 0).Where(Function(T) T.StartsWith("بابت")).ToArray())
+            End Sub)
+            Dim N As Integer
+            Ui.Run(Sub() N = CInt(TestDb.Scalar("Select Count(*) From A_ArticleIdent")))
+            Assert.Equal(Old.Rows.Count + 2, N)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_ArticleIdent Where ArticleDesc Like N'بابت%'"))
+        End Try
+    End Sub
+    ' The subsidiary mapping: an alternate account that does not exist is refused and cleared; 11301 with class 1 and detail 1001 mapped to 11101 is saved and shown again.
+    <Fact>
+    Public Sub SubsidiaryMappingIsSaved()
+        Try
+            FromRibbon("نگاشت معين", Sub(F)
+                Dim A = CType(F, Mali.frmAstMap)
+                Key(A.flxAst, Keys.Insert)
+                Assert.Equal(2, A.flxAst.Rows)
+                Assert.Empty(Yes(Sub()
+                                     Typed(A.flxAst, 1, 1, "11301") : Typed(A.flxAst, 1, 2, "1") : Typed(A.flxAst, 1, 3, "1001")
+                                 End Sub))
+                Assert.Equal({"كد معين مورد نظر پيدا نشد"}, Yes(Sub() Typed(A.flxAst, 1, 4, "99999")))
+                Assert.Equal("", A.flxAst.TextMatrix(1, 4))
+                Typed(A.flxAst, 1, 4, "11101")
+                Assert.Equal({"تغييرات ثبت شد."}, Yes(Sub() A._cmdAction_1.PerformClick()))
+                Assert.Equal({"11301 1 1001 11101"}, Rows(A.flxAst, 1, 2, 3, 4))
+            End Sub)
+            Dim R As String = Nothing
+            Ui.Run(Sub() R = String.Join(" ", SQLLib.SelectX("Select AstCode, DetailClass, Detailcode, Alternate From A_AstMap").Rows(0).ItemArray))
+            Assert.Equal("11301 1 1001 11101", R)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_AstMap Where AstCode = 11301 And Alternate = 11101"))
+        End Try
+    End Sub
+    ' The accumulated P&L voucher: without an account it is refused; the sales of 1405/02/10-11 (12,000,000 credit) go to 39901 on a voucher of op code 702,
+    ' whose number the screen then shows.
+    <Fact>
+    Public Sub AccumulatedProfitAndLossVoucherCarriesTheBalance()
+        TwoVouchers()
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 399, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 399) " &
+                                     "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 39901, N'سود و زيان انباشته', 399 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 39901)"))
+        Dim No As Integer = 0
+        Try
+            FromRibbon("سند سود و زيان انباشته", Sub(F)
+                Dim S = CType(F, Mali.frmSoodZianAnbashteDoc)
+                S.AstAccCode.Text = ""
+                Assert.Equal({"كد معين را وارد كنيد"}, Yes(Sub() S.cmdSave.PerformClick()))
+                S.AstAccCode.Text = "61101" : Members.Invoke(S.AstAccCode, "OnLeave", EventArgs.Empty)
+                S.AstAccAnbashteCode.Text = "39901" : Members.Invoke(S.AstAccAnbashteCode, "OnLeave", EventArgs.Empty)
+                Assert.Equal("سود و زيان انباشته", S.AstAccAnbashteDesc.Text)
+                S.EDocDate.Text = "1405/02/12" : S.MskFromDate.Text = "1405/02/10" : S.MskToDate.Text = "1405/02/11"
+                Assert.Equal({"آيا مطمئن هستيد؟", "اتمام عمليات"}, Yes(Sub() S.cmdSave.PerformClick()))
+                No = CInt(S.EDocNo.Text)
+            End Sub)
+            Dim R As String() = Nothing
+            Ui.Run(Sub() R = SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By AstAccCode").Rows.Cast(Of DataRow).
+                             Select(Function(X) CStr(X(0) & " " & Val(CStr(X(1))) & " " & Val(CStr(X(2))))).ToArray())
+            Assert.Equal({"39901 0 12000000", "61101 12000000 0"}, R)
+            Ui.Run(Sub() Assert.Equal(702, CInt(TestDb.Scalar("Select DocOpCode From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No))))
+        Finally
+            NoVouchers()
+            If No > 0 Then Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No))
+        End Try
+    End Sub
+    ' The balance tree of 1405/02/10-11: each detail line's balance with its side, under the general and subsidiary totals.
+    <Fact>
+    Public Sub BalanceTreeShowsEachAccountsBalance()
+        TwoVouchers()
+        Try
+            FromRibbon("تراز درختي", Sub(F)
+                Dim D = CType(F, Mali.frmDocument)
+                D.SDocDate.Text = "1405/02/10" : D.EDocDate.Text = "1405/02/11"
+                Assert.Empty(Yes(Sub() D._cmdAction_0.PerformClick()))
+                Dim All = Rows(D.flxBalance, 0, 2, 4, 6)
+                Assert.Equal({"11101 1001 5000000بد", "11301 1001 7000000بد", "61101 1001 12000000بس"}, Rows(D.flxBalance, 2, 4, 6).Where(Function(R) R.Contains(" 1001 ")).ToArray())
+                Assert.Contains(All, Function(R) R.Contains("تراز معين : 61101") AndAlso R.EndsWith("12000000بس"))
+            End Sub)
+        Finally
+            NoVouchers()
+        End Try
+    End Sub
+    ' The voucher transfer opens without an error: the network's servers list this one (its SQL Server Browser answer), and connecting to it lists its databases.
+    <Fact>
+    Public Sub VoucherTransferListsTheServersAndTheirDatabases()
+        FromRibbon("انتقال اسناد حسابداري", Sub(F)
+            Dim T = CType(F, Mali.frmTransfereAcc)
+            Dim Me_ = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT")
+            Assert.Contains(Me_, T.comServers.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+            T.comServers.Text = Me_ : T.txtLogin.Text = "admin" : T.txtPassword.Text = "admin"
+            Assert.Empty(Yes(Sub() T.cmdConnect.PerformClick()))
+            Assert.Contains("misdb", T.comDestination.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+            Assert.Equal(Pub1.objConnect.DatabaseName, T.txtSource.Text)
+        End Sub)
+    End Sub
+    ' The approval screen's description search opens on the focused account's description; with a text no account has, OK hands nothing back,
+    ' a part of the description lists the account and OK hands its code back.
+    <Fact>
+    Public Sub DetailSearchedByDescriptionFromTheApproval()
+        FromRibbon("تاييد حساب تفصيل", Sub(F)
+            Dim O = CType(F, Mali.frmOkDetail)
+            O.AllDetail.Checked = True : O.OkFlag(2).Checked = True
+            O.cmdok.PerformClick()
+            O.fgList.Select(Enumerable.Range(1, O.fgList.Rows - 1).Single(Function(R) O.fgList.TextMatrix(R, 1) = "1001"), 1)
+            O._Toolbar1_Button2.PerformClick()
+            Dim S = Application.OpenForms.OfType(Of Mali.frmDescSearchForOK).Single
+            Try
+                Application.DoEvents()
+                Assert.Equal("انبار مركزي", S.Description.Text)
+                S.Description.Text = "ناموجود"
+                Assert.Empty(Yes(Sub() S.cmdOk.PerformClick()))
+                Assert.True(S.Visible)
+                Assert.Equal(0, CInt(InvAcc.Dsc_Srch.fvpCode))
+                S.Description.Text = "مركزي"
+                Assert.Contains(1001, S.AdcHelpSource.Cast(Of DataRowView).Select(Function(R) CInt(R("DetailAccCode"))))
+                S.AdcHelpSource.Position = S.AdcHelpSource.Find("DetailAccCode", 1001)
+                S.cmdOk.PerformClick()
+                Assert.Equal({"1001", "انبار مركزي"}, {CStr(InvAcc.Dsc_Srch.fvpCode), CStr(InvAcc.Dsc_Srch.fvpDesc)})
+            Finally
+                S.Close()
+            End Try
+        End Sub)
     End Sub
 End Class
