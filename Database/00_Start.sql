@@ -119,6 +119,8 @@ CREATE TABLE Z_LoadFormByProfile (
 GO
 CREATE TABLE Z_Config (
     CompanyName nvarchar(200) NULL,
+    -- Prefix of a company's own payroll procedures (004 frmIncOrder runs <CompanyShortName>_P_spIncOrder when it is set).
+    CompanyShortName nvarchar(20) NULL,
     CompanyShareType nvarchar(50) NULL,
     Version nvarchar(20) NULL,
     majorVersion int NULL,

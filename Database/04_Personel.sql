@@ -42,7 +42,26 @@ BEGIN
     ORDER BY I.InvCode, P.Pcode, D.ActionDate
 END
 GO
-CREATE TABLE P_IncOrder (IncRate float NULL, IncAmount float NULL, MinDaySalary float NULL, Yeeaar int NULL, ActDate int NULL, OrderDate int NULL)
+-- The annual raise frmIncOrder saves (IncRate as a factor, 1 + rate/100) and P_spIncOrder turns into draft orders.
+CREATE TABLE P_IncOrder (IncRate float NULL, IncAmount float NULL, MinDaySalary float NULL, Yeeaar int NULL, ActDate int NULL, ActDateStr nvarchar(10) NULL,
+    OrderDate int NULL, OrderDateStr nvarchar(10) NULL, OrderDesc nvarchar(250) NULL, OrderNo nvarchar(30) NULL, CalcYear int NULL, CalcMonth int NULL,
+    ExpireDateStr nvarchar(10) NULL, AutoDelay smallint NULL, OrderType int NULL)
+GO
+-- Annual raise: a draft order for each active person, copied from the order in force with the base pay (Sal1) raised by the factor and
+-- the amount of P_IncOrder, and at least 30 days of its minimum daily wage; dates, number, type and calculation month from P_IncOrder.
+CREATE PROCEDURE P_spIncOrder
+AS
+BEGIN
+    INSERT INTO P_PreSalaryOrder (Pcode, CostCode, DepId, AstGroupCode, idOrderType, EmpLevel, idPost, idJobCode, Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8, Sal9, Sal10, Sal11, Sal12,
+                                  SalaryType, [Group], Base, OrderDate, ExpireDate, ExpireDateStr, OrderDatestr, ActDate, ActDatestr, OrderDesc, OrderNo, AutoDelay, CalcYear, CalcMonth)
+    SELECT O.Pcode, O.CostCode, O.DepId, O.AstGroupCode, I.OrderType, O.EmpLevel, O.idPost, O.idJobCode,
+           CASE WHEN ROUND(ISNULL(O.Sal1, 0) * I.IncRate + ISNULL(I.IncAmount, 0), 0) < I.MinDaySalary * 30 THEN I.MinDaySalary * 30 ELSE ROUND(ISNULL(O.Sal1, 0) * I.IncRate + ISNULL(I.IncAmount, 0), 0) END,
+           O.Sal2, O.Sal3, O.Sal4, O.Sal5, O.Sal6, O.Sal7, O.Sal8, O.Sal9, O.Sal10, O.Sal11, O.Sal12, O.SalaryType, O.[Group], O.Base,
+           I.OrderDate, CASE WHEN I.ExpireDateStr LIKE N'[0-9][0-9][0-9][0-9]/[0-9][0-9]/[0-9][0-9]' THEN dbo.DtoN(I.ExpireDateStr) ELSE 0 END, I.ExpireDateStr, I.OrderDateStr, I.ActDate, I.ActDateStr, I.OrderDesc, I.OrderNo, I.AutoDelay, I.CalcYear, I.CalcMonth
+    FROM P_SalaryOrderLast O JOIN P_Personel P ON P.Pcode = O.Pcode CROSS JOIN P_IncOrder I
+    WHERE P.idLeaveCause IS NULL AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = O.Pcode)
+    SELECT COUNT(*) AS Cnt FROM P_PreSalaryOrder
+END
 GO
 -- The month whose work is entered now: the one after the last calculated month.
 CREATE VIEW PF16_V1 AS

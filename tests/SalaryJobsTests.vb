@@ -713,4 +713,24 @@ Public Class SalaryJobsTests
                                                          Assert.Equal(100000000, Val(G.get_TextMatrix(1, 9)))
                                                      End Sub)
     End Sub
+
+    ' Annual raise (Personel): the rate, minimum daily wage and calculation month typed give each employee a draft order with the raised base pay.
+    <Fact>
+    Public Sub AnnualRaiseMakesDraftOrders()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Insert Into P_Base (BaseType, BaseCode, BaseDesc) Select 2, 9954, N'استخدام' Where Not Exists (Select 1 From P_Base Where BaseType = 2)")
+        Try
+            Dim Texts = OnScreen("پرسنلي", "افزايش سنواتي حقوق", Sub(F)
+                                                                  Box(F, "IncRate").Text = "10"
+                                                                  Box(F, "IncAmount").Text = "0"
+                                                                  Box(F, "MinDaySalary").Text = "2500000"
+                                                                  Box(F, "CalcDate").Text = "1405/09"
+                                                                  Click(F, "m_Save")
+                                                              End Sub)
+            Assert.Equal({"احكام سنوات توليد شد."}, Texts.ToArray)
+            Assert.Equal({"9951 88000000 20000000 1405 9", "9952 75000000 0 1405 9"}, Lines("Select Pcode, Sal1, Sal2, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+        End Try
+    End Sub
 End Class

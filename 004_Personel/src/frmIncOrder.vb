@@ -166,9 +166,9 @@ Friend Class frmIncOrder
             MsgBox("Err: Z_Config file is Empty")
             Exit Sub
         Else
-            ' When CompanyShortName is not null, it prefixes the procedure name with an
+            ' If, not IIf, so that a null name is not trimmed. When CompanyShortName is not null, it prefixes the procedure name with an
             ' underscore. For example, "X" gives "X_P_spIncOrder".
-            ExecStr = IIf(IsDBNull(cfg.Rows(0)("CompanyShortName")), "", Trim(cfg.Rows(0)("CompanyShortName")) & "_") + "P_spIncOrder "
+            ExecStr = If(IsDBNull(cfg.Rows(0)("CompanyShortName")), "", Trim(cfg.Rows(0)("CompanyShortName")) & "_") + "P_spIncOrder "
             Q2 = SQLLib.SelectX(ExecStr, Nothing, "", True, 0, 200, False, False, 3600)
             If SQLLib.SqlError < 0 Then
                 Message.Msg("به علت خطااحكام سنوات توليد نشد.", MsgBoxStyle.OkOnly)
