@@ -601,17 +601,17 @@ RETURN (SELECT CAST(ISNULL(R.Flg, 0) AS bit) AS Flg, P.Pcode, P.Lname + ' ' + P.
 GO
 -- Bonus, severance and leave-balance vouchers (604, 605, 606): the month's rows linked to their voucher, as PF41_V2 for the payslips.
 CREATE VIEW P_GiftDoc AS
-SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_PGift F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocYear, F.DocNo, D.AlDocNo FROM P_PGift F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
 GO
 CREATE VIEW P_BuyDoc AS
-SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_BuyCost F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocYear, F.DocNo, D.AlDocNo FROM P_BuyCost F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
 GO
 -- frmMakeDoc_costing's name for the severance voucher.
 CREATE VIEW P_CostDoc AS
 SELECT * FROM P_BuyDoc
 GO
 CREATE VIEW P_BuyRVacDoc AS
-SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_BuyRVac F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocYear, F.DocNo, D.AlDocNo FROM P_BuyRVac F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
 GO
 -- Bonus voucher lines: the bonus debited on the account frmMakeDoc stored (else the cost group's Gift3 account of p_DSalaryAcc1) by cost
 -- centre; the pay credited on the stored account (else the net pay account of p_DSalaryAcc2) to the stored detail or else to each person;

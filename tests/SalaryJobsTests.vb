@@ -270,7 +270,7 @@ Public Class SalaryJobsTests
                      "Join P_Base J On J.idBase = O.idJobCode And J.BaseCode = 9954 Join P_Chart C On C.DepId = O.DepId And C.DepCode = 9954 Where O.Pcode = 9954"))
     End Sub
 
-    ' Answers each message box of the action with its first button (Yes, OK), returning their texts.
+    ' Answers each message box of the action with its first button (Yes, OK), returning their texts; an error list (Errdlg) is closed.
     Private Shared Function Yes(ByVal Act As Action) As List(Of String)
         Dim Texts As New List(Of String)
         Dim Tm As New Timer With {.Interval = 300}
@@ -278,6 +278,9 @@ Public Class SalaryJobsTests
                                 For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
                                     Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
                                     B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                                For Each E As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.Modal AndAlso X.GetType.Name = "Errdlg").ToList()
+                                    Texts.Add("Errdlg") : E.Close()
                                 Next
                             End Sub
         Tm.Start()
@@ -400,7 +403,7 @@ Public Class SalaryJobsTests
     End Sub
 
     ' Severance: the service hours typed on the tax correction screen give a year of service, the group calculation pays a month's fixed pay
-    ' for it, and the severance voucher (605) posts it to the employee.
+    ' for it, and the severance voucher (605) posts it to the employee. Taken back, severance and voucher are gone.
     <Fact>
     Public Sub SeveranceIsCalculatedAndItsVoucherWritten()
         TwoEmployees()
@@ -424,10 +427,14 @@ Public Class SalaryJobsTests
                                                           End Sub, True)
         Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
         Assert.Equal({"31101 9952 0 60000000", "0 605"}, Voucher("P_BuyCost", 5))
+        Dim No = TestDb.Scalar("Select Max(DocNo) From P_BuyCost Where Yeeaar = 1405 And Moonth = 5")
+        Texts = OnScreen("حقوق و دستمزد", "برگشت محاسبات بازخرید", Sub(F) Click(F, "m_RetBuyCalc"), True)
+        Assert.Contains("  برگشت محاسبات بازخرید با موفقيت انجام شد", Texts)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_BuyCost Where Yeeaar = 1405 And Moonth = 5") + TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
     End Sub
 
     ' Bonus: the year's bonus on the whole fixed pay for a full year of service, taxed above the tax-free amount; its voucher (604) posts
-    ' the bonus to the account typed, the pay to each employee and the tax to the tax account.
+    ' the bonus to the account typed, the pay to each employee and the tax to the tax account. Taken back, bonus and voucher are gone.
     <Fact>
     Public Sub BonusIsCalculatedAndItsVoucherWritten()
         TwoEmployees()
@@ -453,6 +460,10 @@ Public Class SalaryJobsTests
                                                   End Sub, True)
         Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
         Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
+        Dim No = TestDb.Scalar("Select Max(DocNo) From P_PGift Where Yeeaar = 1405")
+        Texts = OnScreen("حقوق و دستمزد", "برگشت محاسبات عيدي", Sub(F) Click(F, "m_RetGift"), True)
+        Assert.Contains("  برگشت محاسبات عيدي با موفقيت انجام شد", Texts)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PGift Where Yeeaar = 1405") + TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
     End Sub
 
     ' Types a grid cell as a user does: selects it, starts its editor, writes, ends the edit.
