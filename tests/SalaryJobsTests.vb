@@ -744,4 +744,33 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
         End Try
     End Sub
+
+    ' Every payroll report of the month previews the employees' rows: salary list, payment list, work, non-continuous items, advances,
+    ' payments and bank payments.
+    <Fact>
+    Public Sub PayrollReportsPreviewTheMonthsRows()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9951, 0, N'1001', 100000000, 88700000) " &
+                        "Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 10, 220) Insert Into P_Advance (Yeeaar, Moonth, Pcode, Advance) Values (1405, 10, 9951, 5000000) " &
+                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 10, 9951, 1, 2, 3000000)")
+        Try
+            For Each R In {"ليست حقوق و مزايا|report2", "ليست پرداخت حقوق|report3", "كاركرد پرسنل|report6", "گزارش مزايا و كسور غير مستمر|report13",
+                           "ليست مساعده كاركنان|report14", "گزارش پرداخت حقوق|report30", "گزارش پرداخت بانك جهت ديسك|report31"}
+                Dim Rows As DataTable = Nothing
+                OnScreen("حقوق و دستمزد", R.Split("|"c)(0), Sub(F)
+                                                               CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 9
+                                                               Box(F, "FCoCode").Text = "0"
+                                                               Box(F, "FPcode").Text = "9951"
+                                                               Box(F, "TPcode").Text = "9952"
+                                                               Click(F, "m_save")
+                                                               Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text.EndsWith(R.Split("|"c)(1) & ".rpt"))
+                                                               Rows = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
+                                                               V.Close()
+                                                           End Sub)
+                Assert.True(Rows.Rows.Count = 1 AndAlso CInt(Rows.Rows(0)("Pcode")) = 9951, R)
+            Next
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 10 Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Advance Where Yeeaar = 1405 And Moonth = 10 Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 10")
+        End Try
+    End Sub
 End Class
