@@ -434,7 +434,8 @@ Public Class SalaryJobsTests
     End Sub
 
     ' Bonus: the year's bonus on the whole fixed pay for a full year of service, taxed above the tax-free amount; its voucher (604) posts
-    ' the bonus to the account typed, the pay to each employee and the tax to the tax account. Taken back, bonus and voucher are gone.
+    ' the bonus to the account typed, the pay to each employee and the tax to the tax account; issued again from the bonus voucher screen it
+    ' replaces the first. Taken back, bonus and voucher are gone.
     <Fact>
     Public Sub BonusIsCalculatedAndItsVoucherWritten()
         TwoEmployees()
@@ -461,6 +462,15 @@ Public Class SalaryJobsTests
         Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
         Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
         Dim No = TestDb.Scalar("Select Max(DocNo) From P_PGift Where Yeeaar = 1405")
+        Texts = OnScreen("حقوق و دستمزد", "صدور سند حسابداري", Sub(F)
+                                                                Box(F, "Yeeaar").Text = "1405"
+                                                                CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                                Click(F, "m_Save")
+                                                            End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And DocOpCode = 604")))
+        No = TestDb.Scalar("Select Max(DocNo) From P_PGift Where Yeeaar = 1405")
         Texts = OnScreen("حقوق و دستمزد", "برگشت محاسبات عيدي", Sub(F) Click(F, "m_RetGift"), True)
         Assert.Contains("  برگشت محاسبات عيدي با موفقيت انجام شد", Texts)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PGift Where Yeeaar = 1405") + TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
