@@ -783,4 +783,31 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 10 Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Advance Where Yeeaar = 1405 And Moonth = 10 Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 10")
         End Try
     End Sub
+
+    ' Constants (Personel): the night coefficient and the year's bonus cap typed are saved, the cap with the rest.
+    <Fact>
+    Public Sub PersonelConstantsAreSaved()
+        Try
+            OnScreen("پرسنلي", "مقادير ثابت", Sub(F)
+                                                  Box(F, "CoeNight").Text = "0.4"
+                                                  Box(F, "MaxYearGift").Text = "50000000"
+                                                  Click(F, "m_save")
+                                              End Sub)
+            Assert.Equal({"1405 0.4 50000000"}, Lines("Select CYear, CoeNight, MaxYearGift From P_Constant"))
+        Finally
+            SQLLib.ExecuteX("Update P_Constant Set CoeNight = 0.35, MaxYearGift = 0")
+        End Try
+    End Sub
+
+    ' Leave balance reconciliation (Personel): the leave balance typed in an employee's row is saved to his file.
+    <Fact>
+    Public Sub LeaveBalanceReconciliationSavesTheRow()
+        TwoEmployees()
+        OnScreen("پرسنلي", "تطبیق اطلاعات مانده مرخصی", Sub(F)
+                                                              Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                              TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9951"), 11, "24")
+                                                              Click(F, "_Command1_1")
+                                                          End Sub)
+        Assert.Equal({"24"}, Lines("Select RVac From P_Personel Where Pcode = 9951"))
+    End Sub
 End Class

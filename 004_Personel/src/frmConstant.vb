@@ -83,6 +83,7 @@ Friend Class frmConstant
             sSQL = sSQL & ", coenight =" & CStr(IIf(Len(Trim(CoeNight.Text)) = 0, 0, Val(CoeNight.Text)))
 
             sSQL = sSQL & ", coeabsence =" & CStr(IIf(Len(Trim(CoeAbsence.Text)) = 0, 0, Val(CoeAbsence.Text)))
+            sSQL = sSQL & ", MaxYearGift =" & CStr(IIf(Len(Trim(MaxYearGift.Text)) = 0, 0, Val(MaxYearGift.Text)))
 
             ' Single quotes are doubled so the text stays inside the SQL string literal.
             sSQL = sSQL & ", OfficeAdd ='" & Replace(OfficeAdd.Text, "'", "''") & "'"
