@@ -118,8 +118,9 @@ CREATE TABLE P_PreSalaryOrder (
     AutoDelay smallint NULL, CalcYear int NULL, CalcMonth int NULL
 )
 GO
+-- PDCode is numbered by the database (frmNCinfo reads it back with @@Identity).
 CREATE TABLE P_NcPayDefId (
-    PDType smallint NOT NULL, PDCode int NOT NULL, PDDesc nvarchar(100) NULL, TaxIn bit NULL, InsIn bit NULL, AstAcc int NULL,
+    PDType smallint NOT NULL, PDCode int IDENTITY(1,1) NOT NULL, PDDesc nvarchar(100) NULL, TaxIn bit NULL, InsIn bit NULL, AstAcc int NULL,
     TaxNC bit NULL, PayType smallint NULL, RemainType smallint NULL, RemainInFish bit NULL, Desc1Lable nvarchar(50) NULL,
     Desc2Lable nvarchar(50) NULL, ActiveFlag bit NULL, NoCost bit NULL, DetailType smallint NULL, Detail int NULL, PRIMARY KEY (PDType, PDCode)
 )
@@ -259,6 +260,14 @@ JOIN P_NcPayDefId D ON D.PDType = @PDType AND (@PDCode IS NULL OR D.PDCode = @PD
 LEFT JOIN P_NCPayDef N ON N.PCode = P.Pcode AND N.Yeeaar = @Y AND N.Moonth = @M AND N.PDType = D.PDType AND N.PDCode = D.PDCode
 WHERE P.idLeaveCause IS NULL AND (@Pcode IS NULL OR P.Pcode = @Pcode) AND (@Exist = 0 OR N.PCode IS NOT NULL)
 ORDER BY P.Pcode, D.PDCode
+GO
+-- The item dialog's (frmNCinfo) account per cost group: empty for a new item, the stored ones for an item.
+CREATE VIEW P_AstAccGroupShow AS
+SELECT AstGroupCode, AstGroupDesc, CAST(NULL AS int) AS AstAccCode, CAST(NULL AS nvarchar(200)) AS AstAccDesc FROM P_CostAstGroup
+GO
+CREATE VIEW P_vwNcCostAst AS
+SELECT A.PdType, A.PDCode, G.AstGroupCode, G.AstGroupDesc, A.AstAccCode, I.AstAccDesc FROM P_NCPayDefIdAst A JOIN P_CostAstGroup G ON G.AstGroupCode = A.AstGroupCode
+LEFT JOIN A_AstAccIdent I ON I.AstAccCode = A.AstAccCode
 GO
 -- Standing claims and debts in frmP_NCPDUsual's column order.
 CREATE VIEW P_vwNCPDUsual AS
@@ -404,10 +413,10 @@ INSERT INTO P_CalcMonth (Yeeaar, Moonth) VALUES (1404, 12)
 INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto,
     AdvancePercent, IsAdvandeMakeDoc, IsAdvanceAfterLoan, DocAutoFlag, IsOverLaw, GiftPayType, ShiftType, Lunch, defLunch, TraficAmnt, DayOfBuyWork, DocDateDay)
 VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'', 30, 0, 0, 0, 0, 0, 0, 0, 0, 0, 30, 30)
--- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart).
-INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 2, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, 1, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
+-- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart); codes 1, 2, 3.
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)

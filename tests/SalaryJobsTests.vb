@@ -810,4 +810,20 @@ Public Class SalaryJobsTests
                                                           End Sub)
         Assert.Equal({"24"}, Lines("Select RVac From P_Personel Where Pcode = 9951"))
     End Sub
+
+    ' Non-continuous item definitions: an earning added through the item dialog with its account gets the next item code.
+    <Fact>
+    Public Sub NonContinuousEarningIsDefined()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_NcPayDefId Where PDDesc = N'حق ماموريت'")
+        Dim Texts As New List(Of String)
+        Texts.AddRange(OnScreen("حقوق و دستمزد", "مزايا و كسور غير مستمر", Sub(F) Texts.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "m_Add"), Sub(D)
+                                                                                                                                          CType(Box(D, "_pdtype_1"), RadioButton).Checked = True
+                                                                                                                                          Box(D, "BaseDesc").Text = "حق ماموريت"
+                                                                                                                                          Box(D, "AstAcc").Text = "81101"
+                                                                                                                                          Click(D, "cmdOk")
+                                                                                                                                          If D.Visible Then D.Close()
+                                                                                                                                      End Sub)), True))
+        Assert.Equal({"1 81101 1"}, Lines("Select PDType, AstAcc, Case When PDCode > 3 Then 1 Else 0 End From P_NcPayDefId Where PDDesc = N'حق ماموريت'"))
+    End Sub
 End Class
