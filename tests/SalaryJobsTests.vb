@@ -826,4 +826,32 @@ Public Class SalaryJobsTests
                                                                                                                                       End Sub)), True))
         Assert.Equal({"1 81101 1"}, Lines("Select PDType, AstAcc, Case When PDCode > 3 Then 1 Else 0 End From P_NcPayDefId Where PDDesc = N'حق ماموريت'"))
     End Sub
+
+    ' The bank disk (Tejarat) writes the month's net pay into the Excel file the user picks: names, accounts and amounts.
+    <Fact>
+    Public Sub TejaratBankSheetIsWritten()
+        TwoEmployees()
+        Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "salaryBank" & Process.GetCurrentProcess.Id & ".xls")
+        IO.File.WriteAllBytes(File, New Byte() {})
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك تجارت') " &
+                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 11, 9951, N'1001', 88700000)")
+        Try
+            OnScreen("حقوق و دستمزد", "ديسك بانك تجارت", Sub(F)
+                                                          CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 10
+                                                          CType(Box(F, "BranchCode"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951"))
+                                                          Dim Dlg = Box(F, "OpenFileDialogExcel")
+                                                          Dialogs.Answering(Of Form)(Sub() Click(F, "m_saveExcel"), Sub(D)
+                                                                                                                      CType(Own(Dlg, "fileNameComboBox"), Control).Text = File
+                                                                                                                      CType(Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                                                                  End Sub)
+                                                      End Sub)
+            Dim G As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+            G.LoadExcel(File)
+            Assert.Contains(Enumerable.Range(0, G.Rows).Select(Function(R) G.get_TextMatrix(R, 1) & " " & G.get_TextMatrix(R, 2) & " " & G.get_TextMatrix(R, 3)), Function(L) L = "علي رضايي 1001 88700000")
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 11")
+            IO.File.Delete(File)
+        End Try
+    End Sub
 End Class
