@@ -854,4 +854,15 @@ Public Class SalaryJobsTests
             IO.File.Delete(File)
         End Try
     End Sub
+
+    ' The personnel-code search narrows the active staff to those whose last name holds what is typed.
+    <Fact>
+    Public Sub PersonnelCodeSearchFindsByLastName()
+        TwoEmployees()
+        OnScreen("حقوق و دستمزد", "جستجوي كد پرسنلي", Sub(F)
+                                                           Box(F, "Pname").Text = "احمد"
+                                                           Dim Src = CType(Box(F, "dtcPerSource"), BindingSource)
+                                                           Assert.Equal({"9952"}, Src.List.Cast(Of DataRowView).Select(Function(R) CStr(R("Pcode"))).Where(Function(P) P.StartsWith("995")).ToArray)
+                                                       End Sub)
+    End Sub
 End Class
