@@ -149,9 +149,10 @@ CREATE TABLE P_Fish (
 GO
 CREATE TABLE P_Advance (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, Advance float NULL, AstAccCred int NULL, DetailAccCred int NULL, DocYear int NULL, DocNo int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
--- CostCode and AstGroupCode from the order in force; DebtAst, CredAst, CredDetail: the voucher's accounts as frmMakeDoc stores them.
+-- CostCode and AstGroupCode from the order in force; DebtAst, CredAst, CredDetail: the voucher's accounts as frmMakeDoc stores them;
+-- IsStored: calculated as a stored (reserve) bonus.
 CREATE TABLE P_PGift (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, Gift3 float NULL, NTax float NULL, Tax float NULL, GiftPay float NULL, DocYear int NULL, DocNo int NULL,
-    CostCode int NULL, AstGroupCode int NULL, DebtAst int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Pcode))
+    CostCode int NULL, AstGroupCode int NULL, DebtAst int NULL, CredAst int NULL, CredDetail int NULL, IsStored smallint NOT NULL DEFAULT 0, PRIMARY KEY (Yeeaar, Pcode))
 GO
 CREATE TABLE P_BuyCost (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, CostAmount float NULL, EndType smallint NULL, DocYear int NULL, DocNo int NULL,
     CostCode int NULL, AstGroupCode int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
@@ -183,7 +184,7 @@ CREATE VIEW P_vwInsurTable AS
 SELECT T.Yeeaar, ISNULL(T.InsurTypeDesk, I.InsurDesc) AS InsurDesc, T.InsurType, T.EmpIns, T.BossIns, T.IdelIns, T.InsInCome FROM P_InsurTable T LEFT JOIN P_InsurType I ON T.InsurType = I.InsurType
 GO
 CREATE VIEW P_PGift_v1 AS
-SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
+SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo, G.IsStored FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
 GO
 CREATE VIEW prs_grFish AS
 SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo, P.idBankCode FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
@@ -299,8 +300,8 @@ CREATE PROCEDURE P_GI_002 @Y int, @M int, @Max float, @TaxFree float, @Round int
 AS
 BEGIN
     DELETE FROM P_PGift WHERE Yeeaar = @Y
-    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, CostCode, AstGroupCode, ActDay, FixSalary)
-    SELECT @Y, @M, P.Pcode, O.CostCode, O.AstGroupCode,
+    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, IsStored, CostCode, AstGroupCode, ActDay, FixSalary)
+    SELECT @Y, @M, P.Pcode, @Stored, O.CostCode, O.AstGroupCode,
            CASE WHEN @DayBasis = 0 THEN ISNULL((SELECT SUM(F.WorkDays) FROM P_Fish F WHERE F.Pcode = P.Pcode AND F.Yeeaar = @Y), 0) ELSE 365 END,
            CASE WHEN @Basis = 0 THEN ISNULL(O.Sal1, 0) ELSE ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0) END
     FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode

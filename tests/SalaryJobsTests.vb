@@ -865,4 +865,24 @@ Public Class SalaryJobsTests
                                                            Assert.Equal({"9952"}, Src.List.Cast(Of DataRowView).Select(Function(R) CStr(R("Pcode"))).Where(Function(P) P.StartsWith("995")).ToArray)
                                                        End Sub)
     End Sub
+
+    ' Bonus correction: the tax of one employee's bonus edited in the grid; the pay follows and both are saved.
+    <Fact>
+    Public Sub BonusRowIsCorrected()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405 Insert Into P_PGift (Yeeaar, Moonth, Pcode, ActDay, FixSalary, Gift3, NTax, Tax, GiftPay) Values (1405, 12, 9951, 365, 100000000, 200000000, 100000000, 10000000, 190000000)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "فرم اصلاح عيدي", Sub(F)
+                                                                 CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 11
+                                                                 Click(F, "cmdRetrieve")
+                                                                 Dim G = CType(Box(F, "vsfQ_Gift"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                 TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 8) = "9951"), 2, "12000000")
+                                                                 Click(F, "cmdSave")
+                                                             End Sub)
+            Assert.Equal({"اصلاح با موفقيت انجام شد"}, Texts.ToArray)
+            Assert.Equal({"200000000 12000000 188000000"}, Lines("Select Gift3, Tax, GiftPay From P_PGift Where Yeeaar = 1405 And Pcode = 9951"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405")
+        End Try
+    End Sub
 End Class
