@@ -155,7 +155,8 @@ CREATE TABLE P_PGift (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NU
     CostCode int NULL, AstGroupCode int NULL, DebtAst int NULL, CredAst int NULL, CredDetail int NULL, IsStored smallint NOT NULL DEFAULT 0, PRIMARY KEY (Yeeaar, Pcode))
 GO
 CREATE TABLE P_BuyCost (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, CostAmount float NULL, EndType smallint NULL, DocYear int NULL, DocNo int NULL,
-    CostCode int NULL, AstGroupCode int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
+    CostCode int NULL, AstGroupCode int NULL, CredAst int NULL, CredDetail int NULL,
+    OrderId int NULL, CostFromYear float NULL, CostToYear float NULL, CostYear float NULL, ActDayYear float NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
 CREATE TABLE P_BuyRVac (Flg bit NULL, Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDayYear float NULL, FixSalary float NULL, RVacAmount float NULL, RVacPrice float NULL, DocYear int NULL, DocNo int NULL, CredAst int NULL, CredDetail int NULL, OrderId int NULL, CostCode int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO

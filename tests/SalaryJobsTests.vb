@@ -885,4 +885,24 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405")
         End Try
     End Sub
+
+    ' Severance correction: one employee's amount of the month edited in the grid and saved.
+    <Fact>
+    Public Sub SeveranceRowIsCorrected()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6 Insert Into P_BuyCost (Yeeaar, Moonth, Pcode, ActDay, FixSalary, CostAmount) Values (1405, 6, 9952, 365, 60000000, 60000000)")
+        Try
+            OnScreen("حقوق و دستمزد", "فرم اصلاح بازخريد خدمت گروهي", Sub(F)
+                                                                          Box(F, "txtFinancyear").Text = "1405"
+                                                                          CType(Box(F, "cmbMoonth"), ComboBox).SelectedIndex = 6
+                                                                          Click(F, "cmdRetreive")
+                                                                          Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                          TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9952"), 4, "55000000")
+                                                                          Click(F, "CmdSave")
+                                                                      End Sub, True)
+            Assert.Equal({"55000000"}, Lines("Select CostAmount From P_BuyCost Where Yeeaar = 1405 And Moonth = 6 And Pcode = 9952"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6")
+        End Try
+    End Sub
 End Class
