@@ -162,6 +162,11 @@ CREATE TABLE P_BuyRVac (Flg bit NULL, Yeeaar int NOT NULL, Moonth int NOT NULL, 
 GO
 CREATE TABLE P_DocTashim (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Detail int NULL, Ast int NULL, Div float NULL, Article nvarchar(200) NULL)
 GO
+-- The voucher split table in frmDocTashim's column order: detail and account with their names, article, share, id.
+CREATE VIEW P_vuDocTashim AS
+SELECT T.Detail, D.DetailAccDesc, T.Ast, A.AstAccDesc, T.Article, T.Div, T.id FROM P_DocTashim T
+LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = T.Detail LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.Ast
+GO
 -- Staff detail accounts (class type 3, as Dsc_Srch.DetailClassTypeForSystems gives for payroll).
 CREATE VIEW P_vwDetailPersonel AS
 SELECT D.DetailAccCode, D.DetailAccDesc FROM A_DetailAccIdent D JOIN A_DetailClass C ON D.DetailClass = C.ClassCode WHERE C.ClassType = 3

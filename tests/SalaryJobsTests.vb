@@ -905,4 +905,21 @@ Public Class SalaryJobsTests
             SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6")
         End Try
     End Sub
+
+    ' The voucher split table: a row added with its detail, account, article and share is saved.
+    <Fact>
+    Public Sub VoucherSplitRowIsAdded()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_DocTashim Where Detail = 9991 Delete From A_DetailAccIdent Where DetailAccCode = 9991 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9991, N'پروژه الف')")
+        OnScreen("حقوق و دستمزد", "جدول تسهيم اسناد", Sub(F)
+                                                         Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                         Click(F, "_Command1_3")
+                                                         TypeCell(G, G.Rows - 1, 0, "9991")
+                                                         TypeCell(G, G.Rows - 1, 2, "81101")
+                                                         TypeCell(G, G.Rows - 1, 4, "سهم پروژه")
+                                                         TypeCell(G, G.Rows - 1, 5, "0.25")
+                                                         Click(F, "_Command1_1")
+                                                     End Sub, True)
+        Assert.Equal({"81101 0.25 سهم پروژه"}, Lines("Select Ast, Div, Article From P_DocTashim Where Detail = 9991"))
+    End Sub
 End Class
