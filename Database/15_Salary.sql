@@ -118,8 +118,9 @@ CREATE TABLE P_PreSalaryOrder (
     AutoDelay smallint NULL, CalcYear int NULL, CalcMonth int NULL
 )
 GO
+-- PDCode is numbered by the database (frmNCinfo reads it back with @@Identity).
 CREATE TABLE P_NcPayDefId (
-    PDType smallint NOT NULL, PDCode int NOT NULL, PDDesc nvarchar(100) NULL, TaxIn bit NULL, InsIn bit NULL, AstAcc int NULL,
+    PDType smallint NOT NULL, PDCode int IDENTITY(1,1) NOT NULL, PDDesc nvarchar(100) NULL, TaxIn bit NULL, InsIn bit NULL, AstAcc int NULL,
     TaxNC bit NULL, PayType smallint NULL, RemainType smallint NULL, RemainInFish bit NULL, Desc1Lable nvarchar(50) NULL,
     Desc2Lable nvarchar(50) NULL, ActiveFlag bit NULL, NoCost bit NULL, DetailType smallint NULL, Detail int NULL, PRIMARY KEY (PDType, PDCode)
 )
@@ -148,16 +149,23 @@ CREATE TABLE P_Fish (
 GO
 CREATE TABLE P_Advance (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, Advance float NULL, AstAccCred int NULL, DetailAccCred int NULL, DocYear int NULL, DocNo int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
--- CostCode and AstGroupCode from the order in force; DebtAst, CredAst, CredDetail: the voucher's accounts as frmMakeDoc stores them.
+-- CostCode and AstGroupCode from the order in force; DebtAst, CredAst, CredDetail: the voucher's accounts as frmMakeDoc stores them;
+-- IsStored: calculated as a stored (reserve) bonus.
 CREATE TABLE P_PGift (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, Gift3 float NULL, NTax float NULL, Tax float NULL, GiftPay float NULL, DocYear int NULL, DocNo int NULL,
-    CostCode int NULL, AstGroupCode int NULL, DebtAst int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Pcode))
+    CostCode int NULL, AstGroupCode int NULL, DebtAst int NULL, CredAst int NULL, CredDetail int NULL, IsStored smallint NOT NULL DEFAULT 0, PRIMARY KEY (Yeeaar, Pcode))
 GO
 CREATE TABLE P_BuyCost (Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDay float NULL, FixSalary float NULL, CostAmount float NULL, EndType smallint NULL, DocYear int NULL, DocNo int NULL,
-    CostCode int NULL, AstGroupCode int NULL, CredAst int NULL, CredDetail int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
+    CostCode int NULL, AstGroupCode int NULL, CredAst int NULL, CredDetail int NULL,
+    OrderId int NULL, CostFromYear float NULL, CostToYear float NULL, CostYear float NULL, ActDayYear float NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
 CREATE TABLE P_BuyRVac (Flg bit NULL, Yeeaar int NOT NULL, Moonth int NOT NULL, Pcode int NOT NULL, ActDayYear float NULL, FixSalary float NULL, RVacAmount float NULL, RVacPrice float NULL, DocYear int NULL, DocNo int NULL, CredAst int NULL, CredDetail int NULL, OrderId int NULL, CostCode int NULL, PRIMARY KEY (Yeeaar, Moonth, Pcode))
 GO
 CREATE TABLE P_DocTashim (id int IDENTITY(1,1) NOT NULL PRIMARY KEY, Detail int NULL, Ast int NULL, Div float NULL, Article nvarchar(200) NULL)
+GO
+-- The voucher split table in frmDocTashim's column order: detail and account with their names, article, share, id.
+CREATE VIEW P_vuDocTashim AS
+SELECT T.Detail, D.DetailAccDesc, T.Ast, A.AstAccDesc, T.Article, T.Div, T.id FROM P_DocTashim T
+LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = T.Detail LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.Ast
 GO
 -- Staff detail accounts (class type 3, as Dsc_Srch.DetailClassTypeForSystems gives for payroll).
 CREATE VIEW P_vwDetailPersonel AS
@@ -182,7 +190,7 @@ CREATE VIEW P_vwInsurTable AS
 SELECT T.Yeeaar, ISNULL(T.InsurTypeDesk, I.InsurDesc) AS InsurDesc, T.InsurType, T.EmpIns, T.BossIns, T.IdelIns, T.InsInCome FROM P_InsurTable T LEFT JOIN P_InsurType I ON T.InsurType = I.InsurType
 GO
 CREATE VIEW P_PGift_v1 AS
-SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
+SELECT G.Pcode, P.Fname + ' ' + P.Lname AS PName, G.Yeeaar, G.Moonth, G.ActDay, G.FixSalary, G.Gift3, G.NTax, G.Tax, G.GiftPay, G.DocNo, G.IsStored FROM P_PGift G JOIN P_Personel P ON G.Pcode = P.Pcode
 GO
 CREATE VIEW prs_grFish AS
 SELECT F.*, P.Fname, P.Lname, P.NationalID, P.InsurNo, P.idBankCode FROM P_Fish F JOIN P_Personel P ON F.Pcode = P.Pcode
@@ -260,6 +268,14 @@ LEFT JOIN P_NCPayDef N ON N.PCode = P.Pcode AND N.Yeeaar = @Y AND N.Moonth = @M 
 WHERE P.idLeaveCause IS NULL AND (@Pcode IS NULL OR P.Pcode = @Pcode) AND (@Exist = 0 OR N.PCode IS NOT NULL)
 ORDER BY P.Pcode, D.PDCode
 GO
+-- The item dialog's (frmNCinfo) account per cost group: empty for a new item, the stored ones for an item.
+CREATE VIEW P_AstAccGroupShow AS
+SELECT AstGroupCode, AstGroupDesc, CAST(NULL AS int) AS AstAccCode, CAST(NULL AS nvarchar(200)) AS AstAccDesc FROM P_CostAstGroup
+GO
+CREATE VIEW P_vwNcCostAst AS
+SELECT A.PdType, A.PDCode, G.AstGroupCode, G.AstGroupDesc, A.AstAccCode, I.AstAccDesc FROM P_NCPayDefIdAst A JOIN P_CostAstGroup G ON G.AstGroupCode = A.AstGroupCode
+LEFT JOIN A_AstAccIdent I ON I.AstAccCode = A.AstAccCode
+GO
 -- Standing claims and debts in frmP_NCPDUsual's column order.
 CREATE VIEW P_vwNCPDUsual AS
 SELECT U.PCode, P.Fname + ' ' + P.Lname AS FullName, U.InAmount, U.PDType, U.PDCode, 0 AS changed, 0 AS newFlag, U.totAmount, U.totPay, U.ActiveFlag, U.idNC,
@@ -290,8 +306,8 @@ CREATE PROCEDURE P_GI_002 @Y int, @M int, @Max float, @TaxFree float, @Round int
 AS
 BEGIN
     DELETE FROM P_PGift WHERE Yeeaar = @Y
-    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, CostCode, AstGroupCode, ActDay, FixSalary)
-    SELECT @Y, @M, P.Pcode, O.CostCode, O.AstGroupCode,
+    INSERT INTO P_PGift (Yeeaar, Moonth, Pcode, IsStored, CostCode, AstGroupCode, ActDay, FixSalary)
+    SELECT @Y, @M, P.Pcode, @Stored, O.CostCode, O.AstGroupCode,
            CASE WHEN @DayBasis = 0 THEN ISNULL((SELECT SUM(F.WorkDays) FROM P_Fish F WHERE F.Pcode = P.Pcode AND F.Yeeaar = @Y), 0) ELSE 365 END,
            CASE WHEN @Basis = 0 THEN ISNULL(O.Sal1, 0) ELSE ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0) END
     FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
@@ -404,10 +420,10 @@ INSERT INTO P_CalcMonth (Yeeaar, Moonth) VALUES (1404, 12)
 INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsence, coeOverHoliday, MaxDayInMonth12, NTaxYearGift, MaxYearGift, OfficeAdd, Motto,
     AdvancePercent, IsAdvandeMakeDoc, IsAdvanceAfterLoan, DocAutoFlag, IsOverLaw, GiftPayType, ShiftType, Lunch, defLunch, TraficAmnt, DayOfBuyWork, DocDateDay)
 VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'', 30, 0, 0, 0, 0, 0, 0, 0, 0, 0, 30, 30)
--- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart).
-INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, 2, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDCode, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, 1, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
+-- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart); codes 1, 2, 3.
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
@@ -601,17 +617,17 @@ RETURN (SELECT CAST(ISNULL(R.Flg, 0) AS bit) AS Flg, P.Pcode, P.Lname + ' ' + P.
 GO
 -- Bonus, severance and leave-balance vouchers (604, 605, 606): the month's rows linked to their voucher, as PF41_V2 for the payslips.
 CREATE VIEW P_GiftDoc AS
-SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_PGift F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocYear, F.DocNo, D.AlDocNo FROM P_PGift F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
 GO
 CREATE VIEW P_BuyDoc AS
-SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_BuyCost F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocYear, F.DocNo, D.AlDocNo FROM P_BuyCost F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
 GO
 -- frmMakeDoc_costing's name for the severance voucher.
 CREATE VIEW P_CostDoc AS
 SELECT * FROM P_BuyDoc
 GO
 CREATE VIEW P_BuyRVacDoc AS
-SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocNo, D.AlDocNo FROM P_BuyRVac F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
+SELECT DISTINCT F.Yeeaar, F.Moonth, D.FinancYear, D.TempDocNo, F.DocYear, F.DocNo, D.AlDocNo FROM P_BuyRVac F JOIN A_AccDocuments D ON D.FinancYear = CAST(F.DocYear AS nvarchar(4)) AND D.TempDocNo = F.DocNo
 GO
 -- Bonus voucher lines: the bonus debited on the account frmMakeDoc stored (else the cost group's Gift3 account of p_DSalaryAcc1) by cost
 -- centre; the pay credited on the stored account (else the net pay account of p_DSalaryAcc2) to the stored detail or else to each person;

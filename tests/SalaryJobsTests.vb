@@ -270,7 +270,7 @@ Public Class SalaryJobsTests
                      "Join P_Base J On J.idBase = O.idJobCode And J.BaseCode = 9954 Join P_Chart C On C.DepId = O.DepId And C.DepCode = 9954 Where O.Pcode = 9954"))
     End Sub
 
-    ' Answers each message box of the action with its first button (Yes, OK), returning their texts.
+    ' Answers each message box of the action with its first button (Yes, OK), returning their texts; an error list (Errdlg) is closed.
     Private Shared Function Yes(ByVal Act As Action) As List(Of String)
         Dim Texts As New List(Of String)
         Dim Tm As New Timer With {.Interval = 300}
@@ -278,6 +278,9 @@ Public Class SalaryJobsTests
                                 For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
                                     Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
                                     B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                                For Each E As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.Modal AndAlso X.GetType.Name = "Errdlg").ToList()
+                                    Texts.Add("Errdlg") : E.Close()
                                 Next
                             End Sub
         Tm.Start()
@@ -400,7 +403,7 @@ Public Class SalaryJobsTests
     End Sub
 
     ' Severance: the service hours typed on the tax correction screen give a year of service, the group calculation pays a month's fixed pay
-    ' for it, and the severance voucher (605) posts it to the employee.
+    ' for it, and the severance voucher (605) posts it to the employee. Taken back, severance and voucher are gone.
     <Fact>
     Public Sub SeveranceIsCalculatedAndItsVoucherWritten()
         TwoEmployees()
@@ -424,10 +427,15 @@ Public Class SalaryJobsTests
                                                           End Sub, True)
         Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
         Assert.Equal({"31101 9952 0 60000000", "0 605"}, Voucher("P_BuyCost", 5))
+        Dim No = TestDb.Scalar("Select Max(DocNo) From P_BuyCost Where Yeeaar = 1405 And Moonth = 5")
+        Texts = OnScreen("حقوق و دستمزد", "برگشت محاسبات بازخرید", Sub(F) Click(F, "m_RetBuyCalc"), True)
+        Assert.Contains("  برگشت محاسبات بازخرید با موفقيت انجام شد", Texts)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_BuyCost Where Yeeaar = 1405 And Moonth = 5") + TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
     End Sub
 
     ' Bonus: the year's bonus on the whole fixed pay for a full year of service, taxed above the tax-free amount; its voucher (604) posts
-    ' the bonus to the account typed, the pay to each employee and the tax to the tax account.
+    ' the bonus to the account typed, the pay to each employee and the tax to the tax account; issued again from the bonus voucher screen it
+    ' replaces the first. Taken back, bonus and voucher are gone.
     <Fact>
     Public Sub BonusIsCalculatedAndItsVoucherWritten()
         TwoEmployees()
@@ -453,6 +461,19 @@ Public Class SalaryJobsTests
                                                   End Sub, True)
         Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
         Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
+        Dim No = TestDb.Scalar("Select Max(DocNo) From P_PGift Where Yeeaar = 1405")
+        Texts = OnScreen("حقوق و دستمزد", "صدور سند حسابداري", Sub(F)
+                                                                Box(F, "Yeeaar").Text = "1405"
+                                                                CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                                Click(F, "m_Save")
+                                                            End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Assert.Equal({"31101 9951 0 190000000", "31101 9952 0 118000000", "0 604"}, Voucher("P_PGift", 12))
+        Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And DocOpCode = 604")))
+        No = TestDb.Scalar("Select Max(DocNo) From P_PGift Where Yeeaar = 1405")
+        Texts = OnScreen("حقوق و دستمزد", "برگشت محاسبات عيدي", Sub(F) Click(F, "m_RetGift"), True)
+        Assert.Contains("  برگشت محاسبات عيدي با موفقيت انجام شد", Texts)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_PGift Where Yeeaar = 1405") + TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)))
     End Sub
 
     ' Types a grid cell as a user does: selects it, starts its editor, writes, ends the edit.
@@ -712,5 +733,193 @@ Public Class SalaryJobsTests
                                                          Assert.Equal("رضايي", H.get_TextMatrix(H.Row, 2))
                                                          Assert.Equal(100000000, Val(G.get_TextMatrix(1, 9)))
                                                      End Sub)
+    End Sub
+
+    ' Annual raise (Personel): the rate, minimum daily wage and calculation month typed give each employee a draft order with the raised base pay.
+    <Fact>
+    Public Sub AnnualRaiseMakesDraftOrders()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Insert Into P_Base (BaseType, BaseCode, BaseDesc) Select 2, 9954, N'استخدام' Where Not Exists (Select 1 From P_Base Where BaseType = 2)")
+        Try
+            Dim Texts = OnScreen("پرسنلي", "افزايش سنواتي حقوق", Sub(F)
+                                                                  Box(F, "IncRate").Text = "10"
+                                                                  Box(F, "IncAmount").Text = "0"
+                                                                  Box(F, "MinDaySalary").Text = "2500000"
+                                                                  Box(F, "CalcDate").Text = "1405/09"
+                                                                  Click(F, "m_Save")
+                                                              End Sub)
+            Assert.Equal({"احكام سنوات توليد شد."}, Texts.ToArray)
+            Assert.Equal({"9951 88000000 20000000 1405 9", "9952 75000000 0 1405 9"}, Lines("Select Pcode, Sal1, Sal2, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+        End Try
+    End Sub
+
+    ' Every payroll report of the month previews the employees' rows: salary list, payment list, work, non-continuous items, advances,
+    ' payments and bank payments.
+    <Fact>
+    Public Sub PayrollReportsPreviewTheMonthsRows()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9951, 0, N'1001', 100000000, 88700000) " &
+                        "Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 10, 220) Insert Into P_Advance (Yeeaar, Moonth, Pcode, Advance) Values (1405, 10, 9951, 5000000) " &
+                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 10, 9951, 1, 2, 3000000)")
+        Try
+            For Each R In {"ليست حقوق و مزايا|report2", "ليست پرداخت حقوق|report3", "كاركرد پرسنل|report6", "گزارش مزايا و كسور غير مستمر|report13",
+                           "ليست مساعده كاركنان|report14", "گزارش پرداخت حقوق|report30", "گزارش پرداخت بانك جهت ديسك|report31"}
+                Dim Rows As DataTable = Nothing
+                OnScreen("حقوق و دستمزد", R.Split("|"c)(0), Sub(F)
+                                                               CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 9
+                                                               Box(F, "FCoCode").Text = "0"
+                                                               Box(F, "FPcode").Text = "9951"
+                                                               Box(F, "TPcode").Text = "9952"
+                                                               Click(F, "m_save")
+                                                               Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text.EndsWith(R.Split("|"c)(1) & ".rpt"))
+                                                               Rows = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
+                                                               V.Close()
+                                                           End Sub)
+                Assert.True(Rows.Rows.Count = 1 AndAlso CInt(Rows.Rows(0)("Pcode")) = 9951, R)
+            Next
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 10 Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Advance Where Yeeaar = 1405 And Moonth = 10 Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 10")
+        End Try
+    End Sub
+
+    ' Constants (Personel): the night coefficient and the year's bonus cap typed are saved, the cap with the rest.
+    <Fact>
+    Public Sub PersonelConstantsAreSaved()
+        Try
+            OnScreen("پرسنلي", "مقادير ثابت", Sub(F)
+                                                  Box(F, "CoeNight").Text = "0.4"
+                                                  Box(F, "MaxYearGift").Text = "50000000"
+                                                  Click(F, "m_save")
+                                              End Sub)
+            Assert.Equal({"1405 0.4 50000000"}, Lines("Select CYear, CoeNight, MaxYearGift From P_Constant"))
+        Finally
+            SQLLib.ExecuteX("Update P_Constant Set CoeNight = 0.35, MaxYearGift = 0")
+        End Try
+    End Sub
+
+    ' Leave balance reconciliation (Personel): the leave balance typed in an employee's row is saved to his file.
+    <Fact>
+    Public Sub LeaveBalanceReconciliationSavesTheRow()
+        TwoEmployees()
+        OnScreen("پرسنلي", "تطبیق اطلاعات مانده مرخصی", Sub(F)
+                                                              Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                              TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9951"), 11, "24")
+                                                              Click(F, "_Command1_1")
+                                                          End Sub)
+        Assert.Equal({"24"}, Lines("Select RVac From P_Personel Where Pcode = 9951"))
+    End Sub
+
+    ' Non-continuous item definitions: an earning added through the item dialog with its account gets the next item code.
+    <Fact>
+    Public Sub NonContinuousEarningIsDefined()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_NcPayDefId Where PDDesc = N'حق ماموريت'")
+        Dim Texts As New List(Of String)
+        Texts.AddRange(OnScreen("حقوق و دستمزد", "مزايا و كسور غير مستمر", Sub(F) Texts.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "m_Add"), Sub(D)
+                                                                                                                                          CType(Box(D, "_pdtype_1"), RadioButton).Checked = True
+                                                                                                                                          Box(D, "BaseDesc").Text = "حق ماموريت"
+                                                                                                                                          Box(D, "AstAcc").Text = "81101"
+                                                                                                                                          Click(D, "cmdOk")
+                                                                                                                                          If D.Visible Then D.Close()
+                                                                                                                                      End Sub)), True))
+        Assert.Equal({"1 81101 1"}, Lines("Select PDType, AstAcc, Case When PDCode > 3 Then 1 Else 0 End From P_NcPayDefId Where PDDesc = N'حق ماموريت'"))
+    End Sub
+
+    ' The bank disk (Tejarat) writes the month's net pay into the Excel file the user picks: names, accounts and amounts.
+    <Fact>
+    Public Sub TejaratBankSheetIsWritten()
+        TwoEmployees()
+        Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "salaryBank" & Process.GetCurrentProcess.Id & ".xls")
+        IO.File.WriteAllBytes(File, New Byte() {})
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك تجارت') " &
+                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 11, 9951, N'1001', 88700000)")
+        Try
+            OnScreen("حقوق و دستمزد", "ديسك بانك تجارت", Sub(F)
+                                                          CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 10
+                                                          CType(Box(F, "BranchCode"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951"))
+                                                          Dim Dlg = Box(F, "OpenFileDialogExcel")
+                                                          Dialogs.Answering(Of Form)(Sub() Click(F, "m_saveExcel"), Sub(D)
+                                                                                                                      CType(Own(Dlg, "fileNameComboBox"), Control).Text = File
+                                                                                                                      CType(Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                                                                  End Sub)
+                                                      End Sub)
+            Dim G As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+            G.LoadExcel(File)
+            Assert.Contains(Enumerable.Range(0, G.Rows).Select(Function(R) G.get_TextMatrix(R, 1) & " " & G.get_TextMatrix(R, 2) & " " & G.get_TextMatrix(R, 3)), Function(L) L = "علي رضايي 1001 88700000")
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 11")
+            IO.File.Delete(File)
+        End Try
+    End Sub
+
+    ' The personnel-code search narrows the active staff to those whose last name holds what is typed.
+    <Fact>
+    Public Sub PersonnelCodeSearchFindsByLastName()
+        TwoEmployees()
+        OnScreen("حقوق و دستمزد", "جستجوي كد پرسنلي", Sub(F)
+                                                           Box(F, "Pname").Text = "احمد"
+                                                           Dim Src = CType(Box(F, "dtcPerSource"), BindingSource)
+                                                           Assert.Equal({"9952"}, Src.List.Cast(Of DataRowView).Select(Function(R) CStr(R("Pcode"))).Where(Function(P) P.StartsWith("995")).ToArray)
+                                                       End Sub)
+    End Sub
+
+    ' Bonus correction: the tax of one employee's bonus edited in the grid; the pay follows and both are saved.
+    <Fact>
+    Public Sub BonusRowIsCorrected()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405 Insert Into P_PGift (Yeeaar, Moonth, Pcode, ActDay, FixSalary, Gift3, NTax, Tax, GiftPay) Values (1405, 12, 9951, 365, 100000000, 200000000, 100000000, 10000000, 190000000)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "فرم اصلاح عيدي", Sub(F)
+                                                                 CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 11
+                                                                 Click(F, "cmdRetrieve")
+                                                                 Dim G = CType(Box(F, "vsfQ_Gift"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                 TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 8) = "9951"), 2, "12000000")
+                                                                 Click(F, "cmdSave")
+                                                             End Sub)
+            Assert.Equal({"اصلاح با موفقيت انجام شد"}, Texts.ToArray)
+            Assert.Equal({"200000000 12000000 188000000"}, Lines("Select Gift3, Tax, GiftPay From P_PGift Where Yeeaar = 1405 And Pcode = 9951"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405")
+        End Try
+    End Sub
+
+    ' Severance correction: one employee's amount of the month edited in the grid and saved.
+    <Fact>
+    Public Sub SeveranceRowIsCorrected()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6 Insert Into P_BuyCost (Yeeaar, Moonth, Pcode, ActDay, FixSalary, CostAmount) Values (1405, 6, 9952, 365, 60000000, 60000000)")
+        Try
+            OnScreen("حقوق و دستمزد", "فرم اصلاح بازخريد خدمت گروهي", Sub(F)
+                                                                          Box(F, "txtFinancyear").Text = "1405"
+                                                                          CType(Box(F, "cmbMoonth"), ComboBox).SelectedIndex = 6
+                                                                          Click(F, "cmdRetreive")
+                                                                          Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                          TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9952"), 4, "55000000")
+                                                                          Click(F, "CmdSave")
+                                                                      End Sub, True)
+            Assert.Equal({"55000000"}, Lines("Select CostAmount From P_BuyCost Where Yeeaar = 1405 And Moonth = 6 And Pcode = 9952"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6")
+        End Try
+    End Sub
+
+    ' The voucher split table: a row added with its detail, account, article and share is saved.
+    <Fact>
+    Public Sub VoucherSplitRowIsAdded()
+        VoucherAccounts()
+        SQLLib.ExecuteX("Delete From P_DocTashim Where Detail = 9991 Delete From A_DetailAccIdent Where DetailAccCode = 9991 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9991, N'پروژه الف')")
+        OnScreen("حقوق و دستمزد", "جدول تسهيم اسناد", Sub(F)
+                                                         Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                         Click(F, "_Command1_3")
+                                                         TypeCell(G, G.Rows - 1, 0, "9991")
+                                                         TypeCell(G, G.Rows - 1, 2, "81101")
+                                                         TypeCell(G, G.Rows - 1, 4, "سهم پروژه")
+                                                         TypeCell(G, G.Rows - 1, 5, "0.25")
+                                                         Click(F, "_Command1_1")
+                                                     End Sub, True)
+        Assert.Equal({"81101 0.25 سهم پروژه"}, Lines("Select Ast, Div, Article From P_DocTashim Where Detail = 9991"))
     End Sub
 End Class
