@@ -256,3 +256,78 @@ RETURN (
     GROUP BY H.InvCode, D.GoodCode
 )
 GO
+-- 013 costing and vouchers
+-- Categories for the standard-rate screens' picker, "all" (-1) first (frmUpdateStandardFee).
+CREATE VIEW I_vwGoodCatCombo
+AS
+SELECT -1 AS catCode, N'همه طبقات' AS catName
+UNION ALL
+SELECT CatCode, CAST(CatCode AS nvarchar(10)) + N':' + CatName FROM GoodCategory
+GO
+-- Receipts/deliveries priced in full and still without their voucher (EstType 0: priced by the pricing run) (frmDocControl, warehouse vouchers).
+CREATE VIEW Ina_vuAdjustDocControl
+AS
+SELECT h.idRD, h.FinancYear, h.RDType, h.InvCode, i.InvName, h.RDNo, h.TypeNo, t.RecDlvTypeDsc, h.RDDate, h.StrDate, t.momOpCode, b.DocDesc,
+    0 AS EstType, N'قيمت گذاري' AS EstDesc, (SELECT MIN(g.CatCode) FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode WHERE d.idRD = h.idRD) AS CatCode
+FROM GoodRecDlvH h
+JOIN Inventory i ON i.InvCode = h.InvCode
+JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+LEFT JOIN BaseDoc b ON b.OpCode = t.momOpCode
+WHERE h.idEstDoc IS NULL AND ISNULL(t.PricingType, h.RDType) <> 0
+    AND EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD)
+    AND NOT EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD AND d.Price IS NULL)
+GO
+-- Issues the voucher of one priced receipt/delivery (frmDocControl): per category of its goods, the stock account (GoodCategory.AstCode,
+-- with the warehouse's detail account) against the category's counter account (DivAstCode, with the voucher's detail account);
+-- a receipt debits stock, a delivery credits it. @DateType 0: date of the last pricing run of its categories (else its own date),
+-- 1: its own date, 2: @DocDate. Refuses a voucher already issued, a line not priced, a category without accounts, a date outside the year.
+CREATE PROCEDURE INA_spDocControlDocGenWithiDRD @FinancYear nvarchar(4), @DateType smallint, @DocDate int, @SysCode smallint, @UserCode int, @idRD int
+AS
+BEGIN
+    DECLARE @RDType smallint, @Date int, @Desc nvarchar(500), @OpCode int, @Temp int, @idAutoDoc int, @Err nvarchar(250), @InvDetail int, @Detail int
+    SELECT @RDType = h.RDType, @Date = h.RDDate, @OpCode = t.momOpCode, @InvDetail = i.DetailCode, @Detail = h.DetailCode,
+        @Desc = t.RecDlvTypeDsc + N' شماره ' + CAST(h.RDNo AS nvarchar(10)) + N' ' + i.InvName,
+        @Err = CASE WHEN h.idEstDoc IS NOT NULL THEN N'سند اين رسيد/تحويل قبلا صادر شده است' END
+    FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo JOIN Inventory i ON i.InvCode = h.InvCode
+    WHERE h.idRD = @idRD AND h.FinancYear = @FinancYear
+    IF @RDType IS NULL SET @Err = N'رسيد/تحويل يافت نشد'
+    IF @Err IS NULL AND EXISTS (SELECT 1 FROM GoodRecDlv WHERE idRD = @idRD AND Price IS NULL) SET @Err = N'رسيد/تحويل قيمت گذاري نشده است'
+    IF @Err IS NULL AND EXISTS (SELECT 1 FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode LEFT JOIN GoodCategory c ON c.CatCode = g.CatCode
+        WHERE d.idRD = @idRD AND (c.AstCode IS NULL OR c.DivAstCode IS NULL)) SET @Err = N'حسابهاي طبقه كالا تعريف نشده است'
+    IF @DateType = 0 SELECT @Date = ISNULL(MAX(CalculateDate), @Date) FROM INA_CalculateHistory
+        WHERE FinancYear = @FinancYear AND CalculateDate >= @Date AND CatCode IN (SELECT g.CatCode FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode WHERE d.idRD = @idRD)
+    IF @DateType = 2 SET @Date = @DocDate
+    IF @Err IS NULL AND NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = @FinancYear AND @Date BETWEEN StartDate AND EndDate)
+        SET @Err = N'تاريخ سند در سال مالي نيست'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode, DocOpCode)
+    VALUES (@FinancYear, @Temp, @Desc, @Date, dbo.NtoD(@Date), 1, ISNULL(@SysCode, 3), @UserCode, @OpCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
+    SET @idAutoDoc = SCOPE_IDENTITY()
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.AstCode, @InvDetail, @Desc + N' - ' + c.CatName,
+        CASE WHEN @RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, CASE WHEN @RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, d.InvCode, d.RDType, d.RDNo
+    FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.AstCode
+    WHERE d.idRD = @idRD GROUP BY c.CatName, c.AstCode, a.TotalAccCode, d.InvCode, d.RDType, d.RDNo
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.DivAstCode, @Detail, @Desc + N' - ' + c.CatName,
+        CASE WHEN @RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, CASE WHEN @RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, d.InvCode, d.RDType, d.RDNo
+    FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.DivAstCode
+    WHERE d.idRD = @idRD GROUP BY c.CatName, c.DivAstCode, a.TotalAccCode, d.InvCode, d.RDType, d.RDNo
+    UPDATE GoodRecDlvH SET idEstDoc = @idAutoDoc, AutoDocNo = @Temp WHERE idRD = @idRD
+    RETURN 0
+END
+GO
+-- Deletes a warehouse voucher by its id and frees the receipts/deliveries it was issued for (frmDocDeleteDev, frmDocDelete).
+CREATE PROCEDURE INA_spDeleteDocWithIdRD @idAutoDoc int
+AS
+BEGIN
+    EXEC A_spDeleteDoc NULL, NULL, @idAutoDoc
+    UPDATE GoodRecDlvH SET idEstDoc = NULL, AutoDocNo = NULL WHERE idEstDoc = @idAutoDoc
+END
+GO

@@ -1,0 +1,123 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' Costing, vouchers and period end of inventory accounting (013_InvAcc) from frmMain's ribbon.
+Public Class InvAccCostingTests
+    ' Category Cat (stock account 11101, counter account 11301 unless NoAccounts) with goods Cat-1 and Cat-2; receipt FirstNo of
+    ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09).
+    Private Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal NoAccounts As Boolean = False)
+        TestDb.LoggedIn()
+        SQLLib.ExecuteX("Delete From A_AccDocItems Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
+                        " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
+                        " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
+                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode, AstCode, DivAstCode) Values (" & Cat & ", N'آزمون سند', 1, " & If(NoAccounts, "Null, Null", "11101, 11301") & ")" &
+                        " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-1', N'آزمون', " & Cat & ")" &
+                        " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-2', N'آزمون', " & Cat & ")")
+        For Each V As Object() In {New Object() {1, 101, 0, "1", 10, 100}, New Object() {1, 101, 0, "2", 5, 40}, New Object() {2, 201, 1, "1", 4, 100}, New Object() {1, 101, 2, "2", 3, Nothing}}
+            Dim No As Integer = FirstNo + CInt(V(2))
+            SQLLib.ExecuteX("If Not Exists (Select * From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No & ") Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" &
+                            V(0) & ", N'1405', 1, " & No & ", " & V(1) & ", " & DateConvert.DtoN("1405/09/1" & V(2)) & ", N'1405/09/1" & V(2) & "')" &
+                            " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, RDType, FinancYear, InvCode, RDNo, N'" & Cat & "-" & V(3) & "', " &
+                            V(4) & ", " & If(V(5) Is Nothing, "Null, Null", V(5) & ", " & CInt(V(4)) * CInt(V(5))) & " From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No)
+        Next
+    End Sub
+
+    ' Clicks a button of the inventory-accounting tab and hands the screen it opened (inside or outside the MDI window) to Check.
+    Private Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(Tb) Tb.Text = "حسابداري انبار").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
+                       Dim Shown As Boolean
+                       Assert.Empty(Dialogs.Answering(Of Errdlg)(Sub() Btn.PerformClick(), Sub(D)
+                                                                                            Shown = True
+                                                                                            D.Close()
+                                                                                        End Sub))
+                       Assert.False(Shown, "the error dialog opened")
+                       Dim F As T = Application.OpenForms.OfType(Of T).Single
+                       Try
+                           Check(F)
+                       Finally
+                           F.Close()
+                       End Try
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ' Clicks a button of frmDocControl and waits for its background work to end; returns the messages shown.
+    Private Shared Function Worked(ByVal F As frmDocControl, ByVal Btn As Button) As List(Of String)
+        Return Dialogs.Answering(Sub()
+                                     Btn.PerformClick()
+                                     Do While F.BackgroundWorker1.IsBusy
+                                         Application.DoEvents()
+                                     Loop
+                                     Application.DoEvents()
+                                 End Sub)
+    End Function
+
+    Private Shared Function Listed(ByVal F As frmDocControl, ByVal RDNo As Integer) As Integer
+        For R As Integer = 1 To F.flxDocControl.Rows - 1
+            If F.flxDocControl.TextMatrix(R, 5) = CStr(RDNo) Then Return R
+        Next
+        Return -1
+    End Function
+
+    ' Per voucher line of a receipt/delivery: account, debit, credit.
+    Private Shared Function Voucher(ByVal RDNo As Integer) As String
+        Return String.Join(" ", SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where RDNo = " & RDNo & " Order By idRow").Rows.Cast(Of DataRow).
+                           Select(Function(R) R(0) & ":" & CDec(R(1)) & "/" & CDec(R(2))))
+    End Function
+
+    ' The output-pricing reversal opens on its category lists (its work table made without the error dialog).
+    <Fact>
+    Public Sub OutputPricingReversalOpensOnTheCategories()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        FromRibbon(Of frmCalcDel)("برگشت محاسبات قيمت گذاري خروجي",
+                   Sub(F) Assert.Equal(CInt(TestDb.Scalar("Select Min(CatCode) From GoodCategory")), CInt(F.cmbCatCode1.SelectedValue)))
+    End Sub
+
+    ' Priced receipts and deliveries without a voucher are listed (the one not priced is not); each gets a balanced voucher on its own date:
+    ' the receipt debits stock 1000 + 200, the delivery credits it 400; then they leave the list.
+    <Fact>
+    Public Sub WarehouseVouchersAreIssuedForPricedReceiptsAndDeliveries()
+        Ui.Run(Sub() Seed(9711, 97101))
+        FromRibbon(Of frmDocControl)("صدور اسناد انبار",
+                   Sub(F)
+                       F.cmdRemFilter.PerformClick()
+                       Worked(F, F.CmdRet)
+                       Assert.True(Listed(F, 97101) > 0 AndAlso Listed(F, 97102) > 0)
+                       Assert.Equal(-1, Listed(F, 97103))
+                       F.optDocDateRD.Checked = True
+                       Worked(F, F.CmdDocIns)
+                       Assert.Equal("", F.flxDocControl.TextMatrix(Listed(F, 97101), 8))
+                       Worked(F, F.CmdRet)
+                       Assert.Equal(-1, Listed(F, 97101))
+                   End Sub)
+        Assert.Equal("11101:1200/0 11301:0/1200", Voucher(97101))
+        Assert.Equal("11101:0/400 11301:400/0", Voucher(97102))
+        Assert.Equal("1405/09/10", CStr(TestDb.Scalar("Select D.strDocDate From A_AccDocuments D Join GoodRecDlvH H On H.AutoDocNo = D.TempDocNo And D.FinancYear = H.FinancYear Where H.RDType = 1 And H.RDNo = 97101")))
+    End Sub
+
+    ' A chosen date before a listed receipt is refused before anything is issued; a category without accounts is refused on its row.
+    <Fact>
+    Public Sub WarehouseVoucherIsRefusedForAnEarlierDateOrACategoryWithoutAccounts()
+        Ui.Run(Sub() Seed(9712, 97111, True))
+        FromRibbon(Of frmDocControl)("صدور اسناد انبار",
+                   Sub(F)
+                       F.cmdRemFilter.PerformClick()
+                       Worked(F, F.CmdRet)
+                       F.optDocDateCust.Checked = True
+                       F.mseDocDate.Text = "1405/01/01"
+                       Assert.Contains(Worked(F, F.CmdDocIns), Function(S) S.StartsWith("تاريخ سند بايد از تاريخ"))
+                       F.mseDocDate.Text = "1405/12/29"
+                       Worked(F, F.CmdDocIns)
+                       Assert.StartsWith("حسابهاي طبقه كالا تعريف نشده است", F.flxDocControl.TextMatrix(Listed(F, 97111), 8))
+                   End Sub)
+        Assert.Equal("", Voucher(97111))
+    End Sub
+End Class
