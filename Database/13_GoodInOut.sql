@@ -292,13 +292,19 @@ BEGIN
     RETURN 0
 END
 GO
--- After posting: a voucher holds at least one line and no line without a positive amount.
+-- After posting: a voucher holds at least one line and no line without a positive amount, and lies in its warehouse's open period.
 CREATE PROCEDURE RD_SpControl @idRD int
 AS
 BEGIN
     IF NOT EXISTS (SELECT 1 FROM GoodRecDlv WHERE idRD = @idRD) OR EXISTS (SELECT 1 FROM GoodRecDlv WHERE idRD = @idRD AND Amount <= 0)
     BEGIN
         RAISERROR (N'اقلام سند ناقص است', 16, 1)
+        RETURN -2
+    END
+    -- A voucher dated before its warehouse's open period lies in a closed period (frmInvClosing).
+    IF EXISTS (SELECT 1 FROM GoodRecDlvH h JOIN INA_LastState s ON s.InvCode = h.InvCode WHERE h.idRD = @idRD AND h.RDDate < s.CalcFDate)
+    BEGIN
+        RAISERROR (N'عمليات انبار تا اين تاريخ بسته شده است', 16, 1)
         RETURN -2
     END
     RETURN 0

@@ -331,3 +331,37 @@ BEGIN
     UPDATE GoodRecDlvH SET idEstDoc = NULL, AutoDocNo = NULL WHERE idEstDoc = @idAutoDoc
 END
 GO
+-- 013 period end
+-- Closings of warehouse operations: each up to a day number (frmInvClosing); a later closing may not go back before the last one.
+CREATE TABLE C_QueueCreateDate (
+    idCalc int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    endDate int NOT NULL,
+    InsertDate datetime NOT NULL DEFAULT GETDATE()
+)
+GO
+-- Stock and its value per warehouse and good at a closing (C_CreateInList).
+CREATE TABLE C_InList (
+    idCalc int NOT NULL,
+    InvCode smallint NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    Amount float NOT NULL,
+    Price float NULL,
+    PRIMARY KEY (idCalc, InvCode, GoodCode)
+)
+GO
+-- Closes every warehouse up to @EndDate: its open period (INA_LastState.CalcFDate, read by Tools.invaccend and RD_SpControl) starts the day after.
+CREATE PROCEDURE C_CreateQueueIds @financYear nvarchar(4), @EndDate int
+AS
+BEGIN
+    UPDATE INA_LastState SET CalcFDate = @EndDate + 1 WHERE CalcFDate <= @EndDate
+    INSERT INTO INA_LastState (InvCode, CalcFDate) SELECT InvCode, @EndDate + 1 FROM Inventory WHERE InvCode NOT IN (SELECT InvCode FROM INA_LastState)
+END
+GO
+-- Keeps each warehouse's stock and value per good up to @EndDate under the closing @idCalc (receipts add, deliveries take).
+CREATE PROCEDURE C_CreateInList @FinancYear nvarchar(4), @EndDate int, @idCalc int
+AS
+INSERT INTO C_InList (idCalc, InvCode, GoodCode, Amount, Price)
+SELECT @idCalc, InvCode, GoodCode, SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END)
+FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND RDDate <= @EndDate
+GROUP BY InvCode, GoodCode
+GO

@@ -120,4 +120,58 @@ Public Class InvAccCostingTests
                    End Sub)
         Assert.Equal("", Voucher(97111))
     End Sub
+    ' Runs Act pressing the first button (Yes, or OK) of each message box and closing the error list (Errdlg); returns their texts.
+    Private Shared Function SayingYes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If B.GetType.Name.Contains("MessageBox") Then
+                                        Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                        B.Controls.OfType(Of Button).First.PerformClick()
+                                    ElseIf TypeOf B Is Errdlg AndAlso B.Visible Then
+                                        Texts.AddRange(CType(B, Errdlg).lstErrors.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                        B.Close()
+                                    End If
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    ' Closing up to today keeps the stock of the day (receipt of 10 for 1000, delivery of 4 for 400) and closes the warehouses: a closing before it is refused, the past closings are shown,
+    ' and a receipt saved today is refused.
+    <Fact>
+    Public Sub ClosingRefusesAnEarlierClosingAndLaterReceiptsInTheClosedPeriod()
+        Ui.Run(Sub() Seed(9713, 97121))
+        Dim Today As Integer = DateConvert.DtoN(Pub1.curDate)
+        Try
+            FromRibbon(Of frmInvClosing)("بستن عمليات انبار",
+                       Sub(F)
+                           F.ToDate.Text = Pub1.curDate
+                           Assert.Equal(1, SayingYes(Sub() F.cmdAction(1).PerformClick()).Count)
+                           F.ToDate.Text = "1405/01/05"
+                           Assert.Contains("تاريخ وارده بايد از تاريخ:" & Today & " بزرگتر باشد", SayingYes(Sub() F.cmdAction(1).PerformClick()))
+                           F.cmdAction(2).PerformClick()
+                           Assert.Equal(CStr(Today), F.flxSteps.TextMatrix(F.flxSteps.Rows - 1, 1))
+                       End Sub)
+            Assert.Equal(Today + 1, CInt(TestDb.Scalar("Select CalcFDate From INA_LastState Where InvCode = 1")))
+            Assert.Equal("6 600", String.Join(" ", SQLLib.SelectX("Select Amount, Price From C_InList Where InvCode = 1 And GoodCode = N'9713-1'").Rows(0).ItemArray))
+            MainTests.FromRibbon("حسابداري انبار", "رسيد انبار",
+                                 Sub(F)
+                                     Dim G = CType(F, frmGoodInOut)
+                                     SayingYes(Sub() G.cmdNew.PerformClick())
+                                     G.vsfGoodList.Select(1, 5) : G.vsfGoodList.StartEditing(1, 5) : G.vsfGoodList.EditText = "1001" : G.vsfGoodList.FinishEditing()
+                                     G.vsfGoodList.Select(1, 13) : G.vsfGoodList.StartEditing(1, 13) : G.vsfGoodList.EditText = "2" : G.vsfGoodList.FinishEditing()
+                                     Assert.Contains(SayingYes(Sub() G.cmdSave.PerformClick()), Function(T) T.StartsWith("عمليات انبار تا اين تاريخ بسته شده است"))
+                                 End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From INA_LastState Delete From C_InList Delete From C_QueueCreateDate"))
+        End Try
+    End Sub
 End Class

@@ -34,9 +34,9 @@ Partial Friend Class frmInvClosing
                           "برروي انبارها نخواهيد بود!!! ", MsgBoxStyle.YesNo, "هشدار!!!") = MsgBoxResult.Yes Then
                     tmpComnd = "Select Max(endDate) as endDate from  C_QueueCreateDate "
                     Rs = SelectX(tmpComnd, Nothing, "", True, 0, 200, False)
-                    If Rs.Rows.Count > 0 Then
+                    If Rs.Rows.Count > 0 AndAlso Not IsDBNull(Rs.Rows(0).Item("EndDate")) Then
                         ' An equal date passes; only a date earlier than the latest recorded
-                        ' closing is refused.
+                        ' closing is refused. Before the first closing Max gives Null.
                         If Rs.Rows(0).Item("EndDate") > DtoN(Me.ToDate.Text) Then
                             MsgBox("تاريخ وارده بايد از تاريخ:" & Rs.Rows(0).Item("EndDate") & _
                                 " بزرگتر باشد")
