@@ -308,7 +308,7 @@ BEGIN
     INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode, DocOpCode)
     VALUES (@FinancYear, @Temp, @Desc, @Date, dbo.NtoD(@Date), 1, ISNULL(@SysCode, 3), @UserCode, @OpCode)
     INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
-    SET @idAutoDoc = SCOPE_IDENTITY()
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
     INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
     SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.AstCode, @InvDetail, @Desc + N' - ' + c.CatName,
         CASE WHEN @RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, CASE WHEN @RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, d.InvCode, d.RDType, d.RDNo
@@ -364,4 +364,84 @@ INSERT INTO C_InList (idCalc, InvCode, GoodCode, Amount, Price)
 SELECT @idCalc, InvCode, GoodCode, SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END)
 FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND RDDate <= @EndDate
 GROUP BY InvCode, GoodCode
+GO
+-- Carries a warehouse's stock at the end of @FinancYear into the next year (frmConvertFinance): a transfer delivery (type of class
+-- @RDClassCode) on the year's last day empties it, a transfer receipt on the next year's first day brings it in, per good and batch
+-- (and per detail account of the vouchers when @DetailFlag = 1), with its value when @PriceFlag = 1. @NewFlag and @DetailMode are
+-- the older caller's (SendFinance) and change nothing. Refuses a second transfer, a missing next year or transfer types.
+CREATE PROCEDURE I_spBLDGRDlvFin @FinancYear nvarchar(4), @InvCode int, @NewFlag smallint = 1, @DetailMode smallint = 0, @PriceFlag smallint = 1,
+    @DetailFlag smallint = 0, @RDClassCode smallint = 6, @UserCode int = NULL
+AS
+BEGIN
+    DECLARE @Next nvarchar(4), @EndDate int, @StartDate int, @DlvType smallint, @RecType smallint, @D int, @No int, @Id int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    SELECT @EndDate = EndDate FROM A_FinancYearInf WHERE FinancYear = @FinancYear
+    SELECT TOP 1 @Next = FinancYear, @StartDate = StartDate FROM A_FinancYearInf WHERE FinancYear > @FinancYear ORDER BY FinancYear
+    SELECT @DlvType = MIN(RecDlvType) FROM GoodRDType WHERE RDType = 2 AND RDClassCode = @RDClassCode
+    SELECT @RecType = MIN(RecDlvType) FROM GoodRDType WHERE RDType = 1 AND RDClassCode = @RDClassCode
+    IF @Next IS NULL
+    BEGIN
+        RAISERROR (N'سال مالي بعد تعريف نشده است', 16, 1)
+        RETURN -2
+    END
+    IF @DlvType IS NULL OR @RecType IS NULL
+    BEGIN
+        RAISERROR (N'نوع رسيد و تحويل انتقالي تعريف نشده است', 16, 1)
+        RETURN -2
+    END
+    IF EXISTS (SELECT 1 FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+        WHERE h.RDType = 2 AND h.FinancYear = @FinancYear AND h.InvCode = @InvCode AND t.RDClassCode = @RDClassCode)
+    BEGIN
+        RAISERROR (N'رسيد انتقالى قبلا ثبت شده است', 16, 1)
+        RETURN -2
+    END
+    CREATE TABLE #Fin (Id int IDENTITY(1,1), Detail int, GoodCode nvarchar(30), BatchNo int, BatchYear nvarchar(4), Amount float, Price float)
+    INSERT INTO #Fin (Detail, GoodCode, BatchNo, BatchYear, Amount, Price)
+    SELECT CASE WHEN @DetailFlag = 1 THEN ISNULL(DetailCode, -1) ELSE -1 END, GoodCode, BatchNo, BatchYear,
+        SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END)
+    FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND InvCode = @InvCode
+    GROUP BY CASE WHEN @DetailFlag = 1 THEN ISNULL(DetailCode, -1) ELSE -1 END, GoodCode, BatchNo, BatchYear
+    HAVING SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END) > 0
+    ORDER BY GoodCode, BatchNo
+    SELECT @D = MIN(Detail) FROM #Fin
+    WHILE @D IS NOT NULL
+    BEGIN
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @InvCode
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, DetailCode, UserCode)
+        VALUES (2, @FinancYear, @InvCode, @No, @DlvType, @EndDate, dbo.NtoD(@EndDate), N'انتقال موجودي به سال مالي ' + @Next, NULLIF(@D, -1), @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @InvCode AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear)
+        SELECT @Id, 2, @FinancYear, @InvCode, @No, Id - (SELECT MIN(Id) FROM #Fin WHERE Detail = @D) + 1, GoodCode, Amount,
+            CASE WHEN @PriceFlag = 1 THEN Price / Amount END, CASE WHEN @PriceFlag = 1 THEN ROUND(Price, 0) END, BatchNo, BatchYear
+        FROM #Fin WHERE Detail = @D
+        EXEC I_spDRInsert @Id
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Next AND InvCode = @InvCode
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, DetailCode, UserCode)
+        VALUES (1, @Next, @InvCode, @No, @RecType, @StartDate, dbo.NtoD(@StartDate), N'موجودي منتقل شده از سال مالي ' + @FinancYear, NULLIF(@D, -1), @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Next AND InvCode = @InvCode AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear)
+        SELECT @Id, 1, @Next, @InvCode, @No, Id - (SELECT MIN(Id) FROM #Fin WHERE Detail = @D) + 1, GoodCode, Amount,
+            CASE WHEN @PriceFlag = 1 THEN Price / Amount END, CASE WHEN @PriceFlag = 1 THEN ROUND(Price, 0) END, BatchNo, ISNULL(BatchYear, @FinancYear)
+        FROM #Fin WHERE Detail = @D
+        EXEC I_spDRInsert @Id
+        SELECT @D = MIN(Detail) FROM #Fin WHERE Detail > @D
+    END
+    DROP TABLE #Fin
+    RETURN 0
+END
+GO
+-- Takes a warehouse's stock transfer back (frmConvertFinance): its transfer deliveries of @FinancYear and transfer receipts of the next year go, their stock with them.
+CREATE PROCEDURE I_spBLDGRDlvFinDel @FinancYear nvarchar(4), @InvCode int, @RDClassCode smallint = 6
+AS
+BEGIN
+    DECLARE @Y nvarchar(4), @T smallint, @N int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    WHILE EXISTS (SELECT 1 FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo WHERE h.InvCode = @InvCode AND t.RDClassCode = @RDClassCode
+        AND ((h.RDType = 2 AND h.FinancYear = @FinancYear) OR (h.RDType = 1 AND h.FinancYear = (SELECT MIN(FinancYear) FROM A_FinancYearInf WHERE FinancYear > @FinancYear))))
+    BEGIN
+        SELECT TOP 1 @Y = h.FinancYear, @T = h.RDType, @N = h.RDNo FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo WHERE h.InvCode = @InvCode AND t.RDClassCode = @RDClassCode
+            AND ((h.RDType = 2 AND h.FinancYear = @FinancYear) OR (h.RDType = 1 AND h.FinancYear = (SELECT MIN(FinancYear) FROM A_FinancYearInf WHERE FinancYear > @FinancYear)))
+        EXEC I_spDeleteRecDlv @Y, @T, @InvCode, @N
+    END
+END
 GO

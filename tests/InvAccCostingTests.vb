@@ -60,6 +60,13 @@ Public Class InvAccCostingTests
                                  End Sub)
     End Function
 
+    ' Ticks the listed receipts/deliveries of these numbers only, as the user does in the check column.
+    Private Shared Sub Ticked(ByVal F As frmDocControl, ByVal ParamArray RDNos As Integer())
+        For R As Integer = 1 To F.flxDocControl.Rows - 1
+            F.flxDocControl(R, 4) = RDNos.Contains(CInt(Val(F.flxDocControl.TextMatrix(R, 5))))
+        Next
+    End Sub
+
     Private Shared Function Listed(ByVal F As frmDocControl, ByVal RDNo As Integer) As Integer
         For R As Integer = 1 To F.flxDocControl.Rows - 1
             If F.flxDocControl.TextMatrix(R, 5) = CStr(RDNo) Then Return R
@@ -93,6 +100,7 @@ Public Class InvAccCostingTests
                        Assert.True(Listed(F, 97101) > 0 AndAlso Listed(F, 97102) > 0)
                        Assert.Equal(-1, Listed(F, 97103))
                        F.optDocDateRD.Checked = True
+                       Ticked(F, 97101, 97102)
                        Worked(F, F.CmdDocIns)
                        Assert.Equal("", F.flxDocControl.TextMatrix(Listed(F, 97101), 8))
                        Worked(F, F.CmdRet)
@@ -112,6 +120,7 @@ Public Class InvAccCostingTests
                        F.cmdRemFilter.PerformClick()
                        Worked(F, F.CmdRet)
                        F.optDocDateCust.Checked = True
+                       Ticked(F, 97111)
                        F.mseDocDate.Text = "1405/01/01"
                        Assert.Contains(Worked(F, F.CmdDocIns), Function(S) S.StartsWith("تاريخ سند بايد از تاريخ"))
                        F.mseDocDate.Text = "1405/12/29"
@@ -172,6 +181,39 @@ Public Class InvAccCostingTests
                                  End Sub)
         Finally
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From INA_LastState Delete From C_InList Delete From C_QueueCreateDate"))
+        End Try
+    End Sub
+    ' The stock of warehouse 1 at the end of 1405 (9714-1: 6 worth 600 after a receipt of 10 and a delivery of 4) goes out on the
+    ' year's last day and comes into 1406 on its first (the stock moves with them); a second transfer is refused; delete takes both back.
+    <Fact>
+    Public Sub YearEndTransferCarriesTheStockIntoTheNextYearOnce()
+        Ui.Run(Sub()
+                   Seed(9714, 97131)
+                   SQLLib.ExecuteX("Insert Into A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) Values (N'1406', 0, 0, 0, 20455, 20819, 1406, 0)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 106, N'رسيد انتقالي', 6)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 206, N'تحويل انتقالي', 6)")
+               End Sub)
+        Dim Moved As Func(Of String, String) = Function(Year) String.Join(" ", SQLLib.SelectX("Select D.Amount, D.Price, H.StrDate From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.TypeNo In (106, 206) And D.FinancYear = N'" & Year & "' And D.GoodCode = N'9714-1'").Rows.Cast(Of DataRow).Select(Function(R) String.Join("/", R.ItemArray)))
+        Dim Stock As Func(Of String, Double) = Function(Year) CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'" & Year & "' And InvCode = 1 And GoodCode = N'9714-1'"))
+        Dim S As Double = Stock("1405")
+        Try
+            FromRibbon(Of frmConvertFinance)("انتقال موجودى از سال مالى جارى به سال آينده",
+                       Sub(F)
+                           F.cmbObject.SelectedValue = CShort(1)
+                           Assert.Equal("1", F.TxtInv.Text)
+                           Members.Invoke(F.TxtInv, "OnValidating", New System.ComponentModel.CancelEventArgs)
+                           Assert.Equal({"عملیات انتقال موجودی انجام شد"}, SayingYes(Sub() F.cmdAction(0).PerformClick()).ToArray())
+                           Assert.Equal("6/600/1405/12/29", Moved("1405"))
+                           Assert.Equal("6/600/1406/01/01", Moved("1406"))
+                           Assert.Equal({S - 6, 6.0}, {Stock("1405"), Stock("1406")})
+                           Assert.Contains("CmdSave: Unknown Error! ", SayingYes(Sub() F.cmdAction(0).PerformClick()))
+                           Assert.Equal("6/600/1406/01/01", Moved("1406"))
+                           Assert.Equal({"عملیات حذف انجام شد"}, SayingYes(Sub() F.cmdAction(1).PerformClick()).ToArray())
+                       End Sub)
+            Assert.Equal("", Moved("1405") & Moved("1406"))
+            Assert.Equal({S, 0.0}, {Stock("1405"), Stock("1406")})
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("I_spBLDGRDlvFinDel N'1405', 1 Delete From GoodStock Where FinancYear = N'1406' Delete From GoodRDType Where RecDlvType In (106, 206) Delete From A_FinancYearInf Where FinancYear = N'1406'"))
         End Try
     End Sub
 End Class
