@@ -445,3 +445,14 @@ BEGIN
     END
 END
 GO
+-- Lines of the warehouse vouchers (issued for receipts/deliveries: INA_spDocControlDocGenWithiDRD) with their loaded account and
+-- description kept beside them (frmUpdateDocument corrects accounts and descriptions).
+CREATE VIEW Ina_vuDocItemsBasedRD
+AS
+SELECT I.FinancYear, I.TempDocNo, I.AstAccCode, I.DetailAccCode, I.ArticleDesc, I.DebtPrice, I.CredPrice, I.InvCode,
+    CASE I.RDType WHEN 1 THEN N'رسيد' ELSE N'تحويل' END AS RdTypeDesc, I.RDNo, I.RDType, I.idRow AS IdRow, D.AlDocNo,
+    I.AstAccCode AS OldAstAccCode, I.ArticleDesc AS OldArticleDesc
+FROM A_AccDocItems I
+JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+WHERE I.RDNo IS NOT NULL AND I.idAutoDoc IN (SELECT idEstDoc FROM GoodRecDlvH)
+GO

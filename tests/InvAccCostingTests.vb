@@ -23,6 +23,12 @@ Public Class InvAccCostingTests
         Next
     End Sub
 
+    ' Deletes the vouchers issued for the receipts/deliveries FirstNo.. (so the year's accounts are left as they were).
+    Private Shared Sub Unissued(ByVal FirstNo As Integer)
+        Ui.Run(Sub() SQLLib.ExecuteX("Declare @I int Select @I = Min(idEstDoc) From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
+                                     " While @I Is Not Null Begin Exec INA_spDeleteDocWithIdRD @I Select @I = Min(idEstDoc) From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " End"))
+    End Sub
+
     ' Clicks a button of the inventory-accounting tab and hands the screen it opened (inside or outside the MDI window) to Check.
     Private Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
         Ui.Run(Sub()
@@ -93,22 +99,26 @@ Public Class InvAccCostingTests
     <Fact>
     Public Sub WarehouseVouchersAreIssuedForPricedReceiptsAndDeliveries()
         Ui.Run(Sub() Seed(9711, 97101))
-        FromRibbon(Of frmDocControl)("صدور اسناد انبار",
-                   Sub(F)
-                       F.cmdRemFilter.PerformClick()
-                       Worked(F, F.CmdRet)
-                       Assert.True(Listed(F, 97101) > 0 AndAlso Listed(F, 97102) > 0)
-                       Assert.Equal(-1, Listed(F, 97103))
-                       F.optDocDateRD.Checked = True
-                       Ticked(F, 97101, 97102)
-                       Worked(F, F.CmdDocIns)
-                       Assert.Equal("", F.flxDocControl.TextMatrix(Listed(F, 97101), 8))
-                       Worked(F, F.CmdRet)
-                       Assert.Equal(-1, Listed(F, 97101))
-                   End Sub)
-        Assert.Equal("11101:1200/0 11301:0/1200", Voucher(97101))
-        Assert.Equal("11101:0/400 11301:400/0", Voucher(97102))
-        Assert.Equal("1405/09/10", CStr(TestDb.Scalar("Select D.strDocDate From A_AccDocuments D Join GoodRecDlvH H On H.AutoDocNo = D.TempDocNo And D.FinancYear = H.FinancYear Where H.RDType = 1 And H.RDNo = 97101")))
+        Try
+            FromRibbon(Of frmDocControl)("صدور اسناد انبار",
+                       Sub(F)
+                           F.cmdRemFilter.PerformClick()
+                           Worked(F, F.CmdRet)
+                           Assert.True(Listed(F, 97101) > 0 AndAlso Listed(F, 97102) > 0)
+                           Assert.Equal(-1, Listed(F, 97103))
+                           F.optDocDateRD.Checked = True
+                           Ticked(F, 97101, 97102)
+                           Worked(F, F.CmdDocIns)
+                           Assert.Equal("", F.flxDocControl.TextMatrix(Listed(F, 97101), 8))
+                           Worked(F, F.CmdRet)
+                           Assert.Equal(-1, Listed(F, 97101))
+                       End Sub)
+            Assert.Equal("11101:1200/0 11301:0/1200", Voucher(97101))
+            Assert.Equal("11101:0/400 11301:400/0", Voucher(97102))
+            Assert.Equal("1405/09/10", CStr(TestDb.Scalar("Select D.strDocDate From A_AccDocuments D Join GoodRecDlvH H On H.AutoDocNo = D.TempDocNo And D.FinancYear = H.FinancYear Where H.RDType = 1 And H.RDNo = 97101")))
+        Finally
+            Unissued(97101)
+        End Try
     End Sub
 
     ' A chosen date before a listed receipt is refused before anything is issued; a category without accounts is refused on its row.
@@ -214,6 +224,42 @@ Public Class InvAccCostingTests
             Assert.Equal({S, 0.0}, {Stock("1405"), Stock("1406")})
         Finally
             Ui.Run(Sub() SQLLib.ExecuteX("I_spBLDGRDlvFinDel N'1405', 1 Delete From GoodStock Where FinancYear = N'1406' Delete From GoodRDType Where RecDlvType In (106, 206) Delete From A_FinancYearInf Where FinancYear = N'1406'"))
+        End Try
+    End Sub
+    ' A warehouse voucher's counter account and description are corrected on the voucher screen and saved; the stock line's account stays locked.
+    <Fact>
+    Public Sub WarehouseVoucherAccountIsCorrected()
+        Ui.Run(Sub() Seed(9715, 97141))
+        Try
+            FromRibbon(Of frmDocControl)("صدور اسناد انبار",
+                       Sub(F)
+                           F.cmdRemFilter.PerformClick()
+                           Worked(F, F.CmdRet)
+                           F.optDocDateRD.Checked = True
+                           Ticked(F, 97141)
+                           Worked(F, F.CmdDocIns)
+                       End Sub)
+            FromRibbon(Of frmUpdateDocument)("اصلاح اسناد حسابداري انبار...",
+                       Sub(F)
+                           F.cmdAction(1).PerformClick()
+                           Dim G = F.flxDocumentList
+                           Dim Rows = Enumerable.Range(1, G.Rows - 1).Where(Function(R) G.TextMatrix(R, 8) = "97141" AndAlso G.TextMatrix(R, 9) = "1").ToList()
+                           Dim Counter = Rows.Single(Function(R) Val(G.TextMatrix(R, 5)) > 0), Stock = Rows.Single(Function(R) Val(G.TextMatrix(R, 4)) > 0)
+                           Assert.False(G.StartEditing(Stock, 1))
+                           G.Select(Counter, 1)
+                           Assert.True(G.StartEditing(Counter, 1))
+                           G.EditText = "61101"
+                           Assert.True(G.FinishEditing())
+                           G.Select(Counter, 3)
+                           Assert.True(G.StartEditing(Counter, 3))
+                           G.EditText = "اصلاح شده"
+                           Assert.True(G.FinishEditing())
+                           Assert.Empty(Dialogs.Answering(Sub() F.cmdAction(2).PerformClick()))
+                       End Sub)
+            Assert.Equal("11101:1200/0 61101:0/1200", Voucher(97141))
+            Assert.Equal("اصلاح شده", CStr(TestDb.Scalar("Select ArticleDesc From A_AccDocItems Where RDNo = 97141 And RDType = 1 And AstAccCode = 61101")))
+        Finally
+            Unissued(97141)
         End Try
     End Sub
 End Class
