@@ -456,3 +456,67 @@ FROM A_AccDocItems I
 JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
 WHERE I.RDNo IS NOT NULL AND I.idAutoDoc IN (SELECT idEstDoc FROM GoodRecDlvH)
 GO
+-- Discrepancy-fix vouchers of the warehouses: per run (BucketNo) of C_spAutoBadBucketDocGen its balance (BalanceId) and voucher (frmBucketDoc, frmDeleteFixDoc).
+CREATE TABLE C_InvFixDocs (
+    FinancYear nvarchar(4) NOT NULL,
+    BucketNo int NOT NULL,
+    BalanceId int NOT NULL,
+    IdAutoDoc int NULL,
+    TempDocNo int NULL,
+    LastRdDate int NULL,
+    PRIMARY KEY (FinancYear, BucketNo, BalanceId)
+)
+GO
+-- A fix taken back takes its voucher with it (frmDeleteFixDoc deletes the rows).
+CREATE TRIGGER C_trInvFixDocsDel ON C_InvFixDocs AFTER DELETE
+AS
+BEGIN
+    CREATE TABLE #FixDel (IdAutoDoc int, FinancYear nvarchar(4), TempDocNo int)
+    INSERT INTO #FixDel SELECT IdAutoDoc, FinancYear, TempDocNo FROM deleted
+    DELETE FROM A_AccDocItems WHERE idAutoDoc IN (SELECT IdAutoDoc FROM #FixDel)
+    DELETE FROM A_AccAutoDocId WHERE idAutoDoc IN (SELECT IdAutoDoc FROM #FixDel)
+    DELETE FROM A_AccDocuments WHERE EXISTS (SELECT 1 FROM #FixDel d WHERE d.FinancYear = A_AccDocuments.FinancYear AND d.TempDocNo = A_AccDocuments.TempDocNo)
+        AND NOT EXISTS (SELECT 1 FROM A_AccDocItems I WHERE I.FinancYear = A_AccDocuments.FinancYear AND I.TempDocNo = A_AccDocuments.TempDocNo)
+    DROP TABLE #FixDel
+END
+GO
+-- Posts on @DocDate a voucher for the overall discrepancy, up to @LastRdDate, between the priced stock of each category stock account
+-- (GoodCategory.AstCode) and that account's balance in the year's vouchers, where it is within @Tolerence (a larger one is left to be
+-- looked into): the stock account against the category's counter account (DivAstCode). Refuses when no discrepancy is within it.
+CREATE PROCEDURE C_spAutoBadBucketDocGen @SysCode smallint, @UserCode int, @Finance nvarchar(4), @DocDate int, @LastRdDate int, @Tolerence float
+AS
+BEGIN
+    DECLARE @Temp int, @idAutoDoc int, @Bucket int, @Desc nvarchar(500)
+    CREATE TABLE #Diff (AstCode int, DivAstCode int, Diff float)
+    INSERT INTO #Diff (AstCode, DivAstCode, Diff)
+    SELECT S.AstCode, S.DivAstCode, ROUND(S.Val - ISNULL((SELECT SUM(I.DebtPrice - I.CredPrice) FROM A_AccDocItems I JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+        WHERE I.FinancYear = @Finance AND I.AstAccCode = S.AstCode AND D.DocDate <= @LastRdDate), 0), 0)
+    FROM (SELECT c.AstCode, MIN(c.DivAstCode) AS DivAstCode, SUM(CASE v.RDType WHEN 1 THEN v.Price ELSE -v.Price END) AS Val
+        FROM GoodRecDlvV v JOIN Good g ON g.GoodCode = v.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+        WHERE v.FinancYear = @Finance AND v.RDDate <= @LastRdDate AND v.Price IS NOT NULL AND c.AstCode IS NOT NULL AND c.DivAstCode IS NOT NULL
+        GROUP BY c.AstCode) S
+    DELETE FROM #Diff WHERE Diff = 0 OR ABS(Diff) > @Tolerence
+    IF NOT EXISTS (SELECT 1 FROM #Diff)
+    BEGIN
+        DROP TABLE #Diff
+        RAISERROR (N'مغايرتي در محدوده مجاز يافت نشد', 16, 1)
+        RETURN -2
+    END
+    SELECT @Bucket = ISNULL(MAX(BucketNo), 0) + 1 FROM C_InvFixDocs WHERE FinancYear = @Finance
+    SET @Desc = N'رفع مغايرت كلي اسناد انبار تا تاريخ ' + dbo.NtoD(@LastRdDate)
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @Finance
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+    VALUES (@Finance, @Temp, @Desc, @DocDate, dbo.NtoD(@DocDate), 1, @SysCode, @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@DocDate, @UserCode, @SysCode, @Finance, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @Finance AND TempDocNo = @Temp
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @Finance, @Temp, @idAutoDoc, a.TotalAccCode, d.AstCode, @Desc, CASE WHEN d.Diff > 0 THEN d.Diff ELSE 0 END, CASE WHEN d.Diff < 0 THEN -d.Diff ELSE 0 END
+    FROM #Diff d LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.AstCode
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @Finance, @Temp, @idAutoDoc, a.TotalAccCode, d.DivAstCode, @Desc, CASE WHEN d.Diff < 0 THEN -d.Diff ELSE 0 END, CASE WHEN d.Diff > 0 THEN d.Diff ELSE 0 END
+    FROM #Diff d LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.DivAstCode
+    INSERT INTO C_InvFixDocs (FinancYear, BucketNo, BalanceId, IdAutoDoc, TempDocNo, LastRdDate) VALUES (@Finance, @Bucket, 1, @idAutoDoc, @Temp, @LastRdDate)
+    DROP TABLE #Diff
+    RETURN 0
+END
+GO

@@ -4,14 +4,14 @@ Imports Xunit
 
 ' Costing, vouchers and period end of inventory accounting (013_InvAcc) from frmMain's ribbon.
 Public Class InvAccCostingTests
-    ' Category Cat (stock account 11101, counter account 11301 unless NoAccounts) with goods Cat-1 and Cat-2; receipt FirstNo of
+    ' Category Cat (stock and counter account: Accounts) with goods Cat-1 and Cat-2; receipt FirstNo of
     ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09).
-    Private Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal NoAccounts As Boolean = False)
+    Private Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal Accounts As String = "11101, 11301")
         TestDb.LoggedIn()
         SQLLib.ExecuteX("Delete From A_AccDocItems Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
                         " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
                         " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
-                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode, AstCode, DivAstCode) Values (" & Cat & ", N'آزمون سند', 1, " & If(NoAccounts, "Null, Null", "11101, 11301") & ")" &
+                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode, AstCode, DivAstCode) Values (" & Cat & ", N'آزمون سند', 1, " & Accounts & ")" &
                         " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-1', N'آزمون', " & Cat & ")" &
                         " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-2', N'آزمون', " & Cat & ")")
         For Each V As Object() In {New Object() {1, 101, 0, "1", 10, 100}, New Object() {1, 101, 0, "2", 5, 40}, New Object() {2, 201, 1, "1", 4, 100}, New Object() {1, 101, 2, "2", 3, Nothing}}
@@ -124,7 +124,7 @@ Public Class InvAccCostingTests
     ' A chosen date before a listed receipt is refused before anything is issued; a category without accounts is refused on its row.
     <Fact>
     Public Sub WarehouseVoucherIsRefusedForAnEarlierDateOrACategoryWithoutAccounts()
-        Ui.Run(Sub() Seed(9712, 97111, True))
+        Ui.Run(Sub() Seed(9712, 97111, "Null, Null"))
         FromRibbon(Of frmDocControl)("صدور اسناد انبار",
                    Sub(F)
                        F.cmdRemFilter.PerformClick()
@@ -260,6 +260,44 @@ Public Class InvAccCostingTests
             Assert.Equal("اصلاح شده", CStr(TestDb.Scalar("Select ArticleDesc From A_AccDocItems Where RDNo = 97141 And RDType = 1 And AstAccCode = 61101")))
         Finally
             Unissued(97141)
+        End Try
+    End Sub
+    ' The overall discrepancy of stock account 11102 (priced stock 1000 + 200 - 400, no voucher yet) is posted only within the tolerance;
+    ' the fix listed on the delete screen is deleted with its voucher.
+    <Fact>
+    Public Sub DiscrepancyWithinTheToleranceIsPostedAndItsFixDeleted()
+        Ui.Run(Sub()
+                   SQLLib.ExecuteX("If Not Exists (Select * From A_AstAccIdent Where AstAccCode = 11102) Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11102, N'موجودي مواد', 111)" &
+                                   " If Not Exists (Select * From A_AstAccIdent Where AstAccCode = 11302) Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11302, N'مغايرت انبار', 113)")
+                   Seed(9716, 97151, "11102, 11302")
+               End Sub)
+        Dim Lines As Func(Of String) = Function() String.Join(" ", SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where AstAccCode In (11102, 11302) Order By idRow").Rows.Cast(Of DataRow).
+                                                       Select(Function(R) R(0) & ":" & CDec(R(1)) & "/" & CDec(R(2))))
+        Try
+            FromRibbon(Of frmBucketDoc)("رفع مغايرت كلي اسناد انبار",
+                       Sub(F)
+                           F.mskRDDate.Text = "1405/09/20"
+                           F.mskDocDate.Text = "1405/09/20"
+                           F.Tolerence.Text = "a"
+                           Assert.Equal({"ميزان مغايرت اشتباه است"}, Dialogs.Answering(Sub() F.cmdAction.PerformClick()).ToArray())
+                           F.Tolerence.Text = "500"
+                           Dialogs.Answering(Sub() F.cmdAction.PerformClick())
+                           Assert.Equal("", Lines())
+                           F.Tolerence.Text = "1000"
+                           Dialogs.Answering(Sub() F.cmdAction.PerformClick())
+                       End Sub)
+            Assert.Equal("11102:800/0 11302:0/800", Lines())
+            FromRibbon(Of frmDeleteFixDoc)("حذف اسناد مغايرت انبار",
+                       Sub(F)
+                           F.cmdAction(2).PerformClick()
+                           Assert.Equal("1405/09/20", F.vsArticle.TextMatrix(F.vsArticle.Rows - 1, 4))
+                           F.chkAllSelect.CheckState = CheckState.Checked
+                           Assert.Equal({"حذف اسناد مغايرت مورد نظر انجام شد."}, Dialogs.Answering(Sub() F.cmdAction(1).PerformClick()).ToArray())
+                           Assert.Equal(1, F.vsArticle.Rows)
+                       End Sub)
+            Assert.Equal("", Lines())
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From C_InvFixDocs"))
         End Try
     End Sub
 End Class
