@@ -520,3 +520,16 @@ BEGIN
     RETURN 0
 END
 GO
+-- Lines of receipts/deliveries whose warehouse voucher is issued, with the voucher (idAutoDoc, DocNo = TempDocNo); the pricing run
+-- (CalculateNumber, GP_UID) is not kept per line here (frmDocDeleteDev, frmDocDelete, frmCalcDelete).
+CREATE VIEW INA_vwGoodRDPriceDocDelFilter
+AS
+SELECT v.FinancYear, v.idRD AS IdRD, v.RD_UID, v.RDType, v.InvCode, i.InvName, v.RDNo, v.TypeNo, v.RecDlvTypeDsc, v.RDDate, v.StrDate, v.ItemRow,
+    v.GoodCode, v.GoodName, v.CountUnit, v.Amount, v.Fee, v.Price, g.CatCode, CAST(NULL AS int) AS CalculateNumber, CAST(NULL AS int) AS GP_UID,
+    v.idEstDoc AS idAutoDoc, v.AutoDocNo AS DocNo, v.AutoDocNo AS TempDocNo, d.DocOpCode
+FROM GoodRecDlvV v
+JOIN Inventory i ON i.InvCode = v.InvCode
+LEFT JOIN Good g ON g.GoodCode = v.GoodCode
+LEFT JOIN A_AccDocuments d ON d.FinancYear = v.FinancYear AND d.TempDocNo = v.AutoDocNo
+WHERE v.idEstDoc IS NOT NULL
+GO

@@ -300,4 +300,38 @@ Public Class InvAccCostingTests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From C_InvFixDocs"))
         End Try
     End Sub
+    ' The warehouse vouchers are listed line by line; the ticked one is deleted and its receipt is free to be issued again.
+    <Fact>
+    Public Sub WarehouseVoucherIsDeleted()
+        Ui.Run(Sub() Seed(9717, 97161))
+        Try
+            FromRibbon(Of frmDocControl)("صدور اسناد انبار",
+                       Sub(F)
+                           F.cmdRemFilter.PerformClick()
+                           Worked(F, F.CmdRet)
+                           F.optDocDateRD.Checked = True
+                           Ticked(F, 97161, 97162)
+                           Worked(F, F.CmdDocIns)
+                       End Sub)
+            FromRibbon(Of frmDocDeleteDev)("حذف اسناد انبار",
+                       Sub(F)
+                           Dim G = F.fglist
+                           Dim Rows = Enumerable.Range(0, G.RowCount).Where(Function(R) CStr(G.GetRowCellValue(R, "RDNo")) = "97161").ToList()
+                           Assert.Equal(2, Rows.Count)
+                           G.SetRowCellValue(Rows(0), "Sel", True)
+                           SayingYes(Sub()
+                                         F.cmdDelete.PerformClick()
+                                         Do While F.BackgroundWorker1.IsBusy
+                                             Application.DoEvents()
+                                         Loop
+                                         Application.DoEvents()
+                                     End Sub)
+                       End Sub)
+            Assert.Equal("", Voucher(97161))
+            Assert.Equal("11101:0/400 11301:400/0", Voucher(97162))
+            Assert.True(IsDBNull(TestDb.Scalar("Select idEstDoc From GoodRecDlvH Where RDType = 1 And RDNo = 97161")))
+        Finally
+            Unissued(97161)
+        End Try
+    End Sub
 End Class

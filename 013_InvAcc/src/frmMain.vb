@@ -43,7 +43,7 @@ Public Class frmMain
 3|حذف ارزيابي هاي استاندارد|InvAcc|InvAcc.frmDocControl|!outcall(1,Me)
 3|صدور اسناد انبار|InvAcc|InvAcc.frmDocControl|!outcall(2,Me)
 3|صدور اسناد انبار در تكنولوژي فرآيند|InvAcc|InvAcc.frmDocControl|!outcall(3,Me)
-3|حذف اسناد انبار|InvAcc|InvAcc.frmDocDeleteDev|
+3|حذف اسناد انبار|InvAcc|InvAcc.frmDocDeleteDev|Dsc_Srch.BackCallQuery=Select * From INA_vwGoodRDPriceDocDelFilter
 3|اصلاح اسناد حسابداري انبار...|InvAcc|InvAcc.frmUpdateDocument|
 3|اصلاح اسناد صورتحساب ...|InvAcc|InvAcc.frmUpdateFactDocument|
 3|رفع مغايرت كلي اسناد انبار|InvAcc|InvAcc.frmBucketDoc|

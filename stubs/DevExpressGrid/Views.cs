@@ -63,7 +63,8 @@ namespace DevExpress.XtraGrid.Views.Base
         public virtual void Invalidate() { }
         public virtual void Focus() => grid?.Focus();
         public virtual void CopyToClipboard() { }
-        public object DataSource => grid?.DataSource;
+        // the list the view shows: a DataTable source gives its DefaultView (callers cast it to DataView, call AddNew)
+        public object DataSource => grid?.DataSource is System.ComponentModel.IListSource s && !s.ContainsListCollection ? s.GetList() : grid?.DataSource;
 
         internal abstract string[] TableHeaders();
         internal abstract IEnumerable<string[]> TableRows();
