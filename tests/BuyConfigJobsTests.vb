@@ -43,4 +43,46 @@ Public Class BuyConfigJobsTests
         End Sub)
         Assert.Equal("1 77 دينار", Rows("Select BaseType, BaseCode, BaseDesc From G_Base Where BaseCode = 77"))
     End Sub
+    ' Types a cell of a classic grid as a user does.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    ' A sales circular of each kind: new, two goods picked from the goods list (Enter) with their quantity and prize, saved to its own tables;
+    ' a circular without an end date is refused.
+    <Fact>
+    Public Sub SalesCircularOfEachKindIsSavedWithItsGoodsAndPrizes()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into GoodCategory (CatCode, CatName) Select 11, N'محصولات' Where Not Exists (Select 1 From GoodCategory Where CatCode = 11)" &
+                                   " Delete From Good Where GoodCode In (N'1101', N'1102')" &
+                                   " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'1101', N'محصول الف', 11) Insert Into Good (GoodCode, GoodName, CatCode) Values (N'1102', N'محصول ب', 11)")
+               End Sub)
+        For Each K In {"بخشنامه جايزه تعدادي فروش GoodAward", "بخشنامه جايزه ريالي فروش GoodAwardR", "بخشنامه مدت اعتبار فروش GoodCredit"}
+            Dim Table = K.Split(" "c).Last, Button = K.Substring(0, K.Length - Table.Length - 1)
+            Dim Before = CInt(TestDb.Scalar("Select IsNull(Max(AId), 0) From " & Table & "H"))
+            AssetJobsTests.Screen("خريد", Button, Sub(F)
+                Dim C = CType(F, Buy.frmCircular)
+                C.ToolStripNew.PerformClick()
+                C.Inv.SelectedIndex = 0
+                For Each R In {0, 1}
+                    C.FlexGood.Row = C.FlexGood.FixedRows + R
+                    Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                    Typed(C.FlexDetail, R + 1, 2, CStr(10 * (R + 1)))
+                    Typed(C.FlexDetail, R + 1, 3, CStr(R + 1))
+                Next
+                C.mskTodate.Text = ""
+                Assert.Equal({"تاریخ  پایان اشتباه است"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+                C.mskTodate.Text = "1405/12/29"
+                Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            End Sub)
+            Dim Id = CInt(TestDb.Scalar("Select Max(AId) From " & Table & "H"))
+            Assert.Equal(Before + 1, Id)
+            Assert.Equal("1101 10 1 | 1102 20 2", Rows("Select GoodCode, gcount, gaward From " & Table & " Where AId = " & Id & " Order By GoodCode"))
+            Assert.Equal(DateConvert.DtoN("1405/12/29"), CInt(TestDb.Scalar("Select ToDate From " & Table & "H Where AId = " & Id)))
+        Next
+    End Sub
 End Class
