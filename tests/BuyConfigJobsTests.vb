@@ -85,4 +85,47 @@ Public Class BuyConfigJobsTests
             Assert.Equal(DateConvert.DtoN("1405/12/29"), CInt(TestDb.Scalar("Select ToDate From " & Table & "H Where AId = " & Id)))
         Next
     End Sub
+    ' A purchase circular of each kind over the goods of the checked suppliers; the quantity-award one then copied as a credit circular whose
+    ' days are set for all rows at once.
+    <Fact>
+    Public Sub PurchaseCircularOfEachKindIsSavedAndCopiedAsACreditCircular()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9601', N'9602') Delete From GoodGroup Where GID = 96" &
+                                   " Insert Into GoodGroup (GID, GName, Capacity) Values (96, N'تامين كننده آزمون', 1)" &
+                                   " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'9601', N'قطعه الف', 1, 96) Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'9602', N'قطعه ب', 1, 96)")
+               End Sub)
+        For Each K In {"بخشنامه جايزه تعدادي خريد BGoodAward", "بخشنامه جايزه ريالي خريد BGoodAwardR", "بخشنامه مدت اعتبار خريد BGoodCredit"}
+            Dim Table = K.Split(" "c).Last, Button = K.Substring(0, K.Length - Table.Length - 1)
+            Dim Before = CInt(TestDb.Scalar("Select IsNull(Max(AId), 0) From " & Table & "H"))
+            AssetJobsTests.Screen("خريد", Button, Sub(F)
+                Dim C = CType(F, Buy.frmBCircular)
+                C.ToolStripNew.PerformClick()
+                For Each R In {0, 1}
+                    C.FlexGood.Row = C.FlexGood.FixedRows + Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Select(Function(X) CStr(C.FlexGood(X, 0))).ToList.IndexOf("960" & (R + 1))
+                    Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                    Typed(C.FlexDetail, R + 1, 2, CStr(10 * (R + 1)))
+                    Typed(C.FlexDetail, R + 1, 3, CStr(R + 1))
+                Next
+                Assert.Equal({"کالا  در لیست می باشد و تکراری است"}, AssetJobsTests.Shown(Sub() Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                C.mskTodate.Text = "1405/12/29"
+                Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+                If Table = "BGoodAward" Then
+                    C.ToolStripcredit.PerformClick()
+                    Dim W = Application.OpenForms.OfType(Of Buy.frmBCircularWithCredit).Single
+                    Try
+                        W.txtDef.Text = "30"
+                        W.CmdSet.PerformClick()
+                        Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() W.ToolStripSave.PerformClick()))
+                    Finally
+                        W.Close()
+                    End Try
+                End If
+            End Sub)
+            Dim Id = CInt(TestDb.Scalar("Select Max(AId) From " & Table & "H"))
+            Assert.Equal(Before + 1, Id)
+            Assert.Equal("9601 10 1 | 9602 20 2", Rows("Select GoodCode, gcount, gaward From " & Table & " Where AId = " & Id & " Order By GoodCode"))
+            If Table = "BGoodAward" Then Assert.Equal("9601 0 30 | 9602 0 30", Rows("Select GoodCode, gcount, gaward From BGoodCredit Where AId = (Select Max(AId) From BGoodCreditH) Order By GoodCode"))
+        Next
+    End Sub
 End Class

@@ -260,18 +260,19 @@ Cont:
         sTrans.Commit()
         FlagSave = False
         MsgBox(".اطلاعات ثبت گرديد", MsgBoxStyle.MsgBoxRight)
-        Recovery_Form(Val(txtAId.Text))
+        ' The list is read again and moved to the circular just saved (mAId) before its rows are loaded.
         Select Case CallType_
             Case enmCircular.GoodAward
                 HeaderSource.DataSource = UseX("BGoodAwardH", "", Nothing, "AId")
-                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", CInt(mAId))
             Case enmCircular.GoodAwardR
                 HeaderSource.DataSource = UseX("BGoodAwardRH", "", Nothing, "AId")
-                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", CInt(mAId))
             Case enmCircular.GoodCredit
                 HeaderSource.DataSource = UseX("BGoodCreditH", "", Nothing, "AId")
-                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", CInt(mAId))
         End Select
+        Recovery_Form(Val(mAId))
 
         Exit Sub
 ErrLab:

@@ -460,19 +460,20 @@ Friend Class frmBCircularWithCredit
     ' back the committed work.
     TrSave = False
     MsgBox(".اطلاعات ثبت گرديد", MsgBoxStyle.MsgBoxRight)
-    Call Recovery_Form(CInt(Val(txtAId.Text)))
+    ' The list is read again and moved to the circular just saved (Pid) before its rows are loaded.
     Select Case CallType_
       Case enmCircular.BGoodAward
         HeaderSource.DataSource = UseX("BGoodAwardH", "", Nothing, "AId", 0, 200, False, 3600)
-        HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+        HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", CInt(Pid))
       Case enmCircular.BGoodAwardR
         HeaderSource.DataSource = UseX("BGoodAwardRH", "", Nothing, "AId", 0, 200, False, 3600)
-        HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+        HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", CInt(Pid))
 
       Case enmCircular.BGoodCredit
         HeaderSource.DataSource = UseX("BGoodCreditH", "", Nothing, "AId", 0, 200, False, 3600)
-        HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+        HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", CInt(Pid))
     End Select
+    Call Recovery_Form(CInt(Val(Pid)))
     ' Setting txtAId raises TextChanged, which reloads the items while the box is disabled.
     txtAId.Text = Pid
 
