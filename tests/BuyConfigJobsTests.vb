@@ -128,4 +128,35 @@ Public Class BuyConfigJobsTests
             If Table = "BGoodAward" Then Assert.Equal("9601 0 30 | 9602 0 30", Rows("Select GoodCode, gcount, gaward From BGoodCredit Where AId = (Select Max(AId) From BGoodCreditH) Order By GoodCode"))
         Next
     End Sub
+    ' Three prices of two goods of the checked suppliers saved as a draft, then approved: the draft is marked applied by the user and the
+    ' active price circular holds the prices; an applied draft is not saved again.
+    <Fact>
+    Public Sub ThreeWayPricesAreDraftedThenApprovedIntoTheActiveCircular()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9701', N'9702') Delete From GoodGroup Where GID = 97" &
+                                   " Insert Into GoodGroup (GID, GName, Capacity) Values (97, N'تامين كننده قيمت', 1)" &
+                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9701', N'كالاي قيمت الف', N'عدد', 1, 97) Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9702', N'كالاي قيمت ب', N'عدد', 1, 97)")
+               End Sub)
+        AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
+            Dim C = CType(F, Buy.frmCircularPriceTemp)
+            C.ToolStripNew.PerformClick()
+            For Each R In {0, 1}
+                C.FlexGood.Row = Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Single(Function(X) CStr(C.FlexGood(X, 0)) = "970" & (R + 1))
+                Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                C.FlexDetail.FinishEditing()
+                For Each Col In {5, 6, 7}
+                    Typed(C.FlexDetail, R + 1, Col, CStr((R + 1) * 1000 + Col))
+                Next
+            Next
+            Assert.Equal({".ثبت موقت انجام گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            Dim PId = C.txtPId.Text
+            Assert.Equal("9701 1005 1006 1007 | 9702 2005 2006 2007", Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceTypeT Where PId = " & PId & " Order By GoodCode"))
+            Assert.Equal({".بخشنامه قیمت اعمال گرديد"}, AssetJobsTests.Shown(Sub() C.TlbApply.PerformClick()))
+            Assert.Equal("1 1 مدير سيستم", Rows("Select State, UserCodeA, UserNameA From GoodPriceTypeHT Where PId = " & PId))
+            Assert.Equal("9701 1005 1006 1007 | 9702 2005 2006 2007", Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceType Where PId = (Select Max(PId) From GoodPriceTypeH) Order By GoodCode"))
+            C.HeaderSource.Position = C.HeaderSource.Find("PId", CInt(PId))
+            Assert.Equal({"این بخشنامه اعمال گردیده حذف یااصلاح آن امکان پذیر نمی باشدلطفا بخشنامه جدید ثبت گردد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+        End Sub)
+    End Sub
 End Class
