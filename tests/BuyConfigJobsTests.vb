@@ -159,4 +159,34 @@ Public Class BuyConfigJobsTests
             Assert.Equal({"این بخشنامه اعمال گردیده حذف یااصلاح آن امکان پذیر نمی باشدلطفا بخشنامه جدید ثبت گردد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
         End Sub)
     End Sub
+    ' A user added on the users' list, then given user type 1 of the sales system on the system users' screen (which opens on system 1).
+    <Fact>
+    Public Sub UserIsAddedAndGivenATypeOfASystem()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode In (Select UserCode From Z_Users Where UserID = N'test21') Delete From Z_Users Where UserID = N'test21'")
+               End Sub)
+        Dim Code = ""
+        AssetJobsTests.Screen("پيكربندي", "معرفي  كاربران", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "fgList")
+            Dim R = G.Rows - 1
+            Code = G.TextMatrix(R, 1)
+            Assert.Equal(CStr(TestDb.Scalar("Select Max(UserCode) + 1 From Z_Users")), Code)
+            Typed(G, R, 2, "كاربر آزمون")
+            Typed(G, R, 3, "test21")
+            Typed(G, R, 4, "pw21")
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+        End Sub)
+        Assert.Equal(Code & " كاربر آزمون pw21", Rows("Select UserCode, UserName, dbo.EncodeDecode(Password, 1) From Z_Users Where UserID = N'test21'"))
+        AssetJobsTests.Screen("پيكربندي", "معرفي كاربران سيستم", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "fgList")
+            Assert.Equal("سيستم فروش", Box(Of ComboBox)(F, "DataSysID").Text)
+            Dim R = G.Rows - 1
+            Assert.Equal("1 مدير سيستم 1 مدير سيستم", String.Join(" ", Enumerable.Range(1, 4).Select(Function(C) G.TextMatrix(1, C))))
+            Typed(G, R, 1, "1")
+            Typed(G, R, 3, Code)
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+        End Sub)
+        Assert.Equal("1 1", Rows("Select SysCode, UserTypeCode From Z_Usersys Where UserCode = " & Code))
+    End Sub
 End Class

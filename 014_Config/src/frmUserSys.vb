@@ -138,7 +138,7 @@ L1:
         Dim Olist As DataTable = SQLLib.UseX("z_systems", "")
 
         DataSysID.DataSource = Olist
-        DataSysID.SelectedValue = CStr(1)
+        DataSysID.SelectedValue = CShort(1)
 
 
         Tools.ReportFGOLE("Z_vwusersys", fgList, "syscode=" & DataSysID.SelectedValue, , True, False, -1, 1)
