@@ -45,4 +45,16 @@ Public Class ManagmentJobsTests
         End Sub)
         Assert.Equal("روش آزمون دوم", CStr(TestDb.Scalar("Select GName From Method Where GCode = 9101")))
     End Sub
+    ' Reading the settings (بازخواني) lists the receipt/delivery types under their branch.
+    <Fact>
+    Public Sub SettingsTreeListsTheTypesUnderTheirBranches()
+        AssetJobsTests.Screen("مديريت", "مرور تنظيمات سيستم", Sub(F)
+            Dim Tree = AssetJobsTests.Box(Of TreeView)(F, "settingTree")
+            Dim Shown = Function() String.Join(" ", Tree.Nodes.Find("RD", True).Single.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name))
+            Dim Types = String.Join(" ", SQLLib.SelectX("Select Case When RDType = 1 Then 'R' Else 'D' End + Cast(RecDlvType As nvarchar(10)) From GoodRDType").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).OrderBy(Function(X) X, StringComparer.Ordinal))
+            Assert.NotEqual("", Types)
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdAction")))
+            Assert.Equal(Types, String.Join(" ", Shown().Split(" "c).OrderBy(Function(X) X, StringComparer.Ordinal)))
+        End Sub)
+    End Sub
 End Class
