@@ -92,7 +92,7 @@ Public Class BuyConfigJobsTests
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9601', N'9602') Delete From GoodGroup Where GID = 96" &
-                                   " Insert Into GoodGroup (GID, GName, Capacity) Values (96, N'تامين كننده آزمون', 1)" &
+                                   " Insert Into GoodGroup (GID, GCode, GName, Capacity) Values (96, N'96', N'تامين كننده آزمون', 1)" &
                                    " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'9601', N'قطعه الف', 1, 96) Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'9602', N'قطعه ب', 1, 96)")
                End Sub)
         For Each K In {"بخشنامه جايزه تعدادي خريد BGoodAward", "بخشنامه جايزه ريالي خريد BGoodAwardR", "بخشنامه مدت اعتبار خريد BGoodCredit"}
@@ -135,7 +135,7 @@ Public Class BuyConfigJobsTests
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9701', N'9702') Delete From GoodGroup Where GID = 97" &
-                                   " Insert Into GoodGroup (GID, GName, Capacity) Values (97, N'تامين كننده قيمت', 1)" &
+                                   " Insert Into GoodGroup (GID, GCode, GName, Capacity) Values (97, N'97', N'تامين كننده قيمت', 1)" &
                                    " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9701', N'كالاي قيمت الف', N'عدد', 1, 97) Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9702', N'كالاي قيمت ب', N'عدد', 1, 97)")
                End Sub)
         AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
@@ -188,5 +188,7 @@ Public Class BuyConfigJobsTests
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
         End Sub)
         Assert.Equal("1 1", Rows("Select SysCode, UserTypeCode From Z_Usersys Where UserCode = " & Code))
+        ' The user's code is taken by RightsTests when it runs later.
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode = " & Code & " Delete From Z_Users Where UserCode = " & Code))
     End Sub
 End Class
