@@ -393,4 +393,31 @@ Public Class InvSaleJobsTests
                              End Sub)
         Ui.Run(Sub() Assert.Equal(CDbl(TestDb.Scalar(Lines)), CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'"))))
     End Sub
+
+    ' Logical stock (frmLogicalStock): a good's stock less what open customer requests dated before the day promise out; a click
+    ' on its row opens its movements (frmDetaiLogicStock).
+    <Fact>
+    Public Sub LogicalStockDeductsOpenRequestsBeforeTheDay()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into BaseType (TypeNo, TypeDsc, LogicStock) Select 1805, N'درخواست مشتري', -1 Where Not Exists (Select 1 From BaseType Where TypeNo = 1805)" &
+                                   " Delete From GoodRDBase Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177 Delete From GRDBHeader Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177" &
+                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1805, N'1405', 9177, " & DateConvert.DtoN("1405/01/05") & ", N'1405/01/05', 9171, 1)" &
+                                   " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1805, N'1405', 9177, 1, N'1002', 4)")
+               End Sub)
+        MainTests.FromRibbon("انبار", "موجودي منطقي",
+                             Sub(F)
+                                 Dim L = C(F, "fgLogicalStock")
+                                 C(F, "TillDate").Text = "1405/01/06" : C(F, "LikeGoodCode").Text = "1002"
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "Command1").PerformClick()))
+                                 Assert.Equal(2, L.Rows)
+                                 Assert.Equal({"1002", "4"}, {L.TextMatrix(1, 1), L.TextMatrix(1, 5)})
+                                 Assert.Equal(Val(L.TextMatrix(1, 3)) - 4, Val(L.TextMatrix(1, 6)))
+                                 L.Select(1, 1)
+                                 Members.Invoke(L, "OnClick", EventArgs.Empty)
+                                 Dim D As Object = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmDetaiLogicStock")
+                                 Assert.Equal("مهره فولادي", C(D, "GoodName").Text)
+                                 D.Close()
+                             End Sub)
+    End Sub
 End Class
