@@ -350,8 +350,8 @@ Public Class InvSaleJobsTests
         Assert.Equal({"1001 1500 1405/03/01"}, Rows("Select F.GoodCode, F.Fee, F.strExecutivDate From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9175"))
     End Sub
 
-    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group, a second
-    ' save of the same group and good changes its price.
+    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group; the pair
+    ' found again by its codes shows that price, and saving a new one changes it.
     <Fact>
     Public Sub GroupPriceOfAGoodIsSavedThenChanged()
         Ui.Run(Sub()
@@ -370,6 +370,11 @@ Public Class InvSaleJobsTests
                                  Assert.Equal({"نرخ کالاراواردکنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                                  P.Fee.Text = "2500" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 ' the saved pair is found again by its codes and shows its price
+                                 P.cmdIns.PerformClick()
+                                 P.Groupcode.Text = "9176" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 Assert.Equal("2500", P.Fee.Text)
                                  P.Fee.Text = "2600" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                              End Sub)
