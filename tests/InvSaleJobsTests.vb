@@ -425,4 +425,25 @@ Public Class InvSaleJobsTests
                                  D.Close()
                              End Sub)
     End Sub
+
+    ' Branch details (frmInvPer): a branch browsed to shows its details; a share that is no number is refused, a valid one saved.
+    <Fact>
+    Public Sub BranchDetailsAreBrowsedAndSaved()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917" &
+                                   " Insert Into Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SharePer, VisitorPer) Values (917, N'شعبه شرق', N'خيابان اول', 1001, 2, 0, 2, 1, 5, 2)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "اطلاعات تکمیلی شعب",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmInvPer)
+                                 P.adcInventory.MoveLastItem.PerformClick()
+                                 Assert.Equal("917 شعبه شرق 5", P.InvCode.Text & " " & P.InvName.Text & " " & P.txtSharePer.Text)
+                                 P.txtSharePer.Text = "ده" : P.txtTel.Text = "02133334444"
+                                 Assert.Equal({".درصد سهم شعبه صحیح را وارد كنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.txtSharePer.Text = "12"
+                                 Assert.Equal({"ثبت با موفقیت انجام شد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                             End Sub)
+        Assert.Equal({"12 2 02133334444"}, Rows("Select SharePer, VisitorPer, Tel From Inventory Where InvCode = 917"))
+    End Sub
 End Class
