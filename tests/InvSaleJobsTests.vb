@@ -446,4 +446,26 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Equal({"12 2 02133334444"}, Rows("Select SharePer, VisitorPer, Tel From Inventory Where InvCode = 917"))
     End Sub
+
+    ' Account search (frmAccSrch): the user walks down group, subgroup, total and detail account, and OK copies the detail
+    ' account's code to the clipboard; back returns to the level above.
+    <Fact>
+    Public Sub AccountSearchWalksDownToADetailAccountAndCopiesItsCode()
+        MainTests.FromRibbon("انبار", "انتخاب حساب",
+                             Sub(F)
+                                 Dim Src = C(F, "Adodc1")
+                                 Dim Pick = Sub(Code As Integer)
+                                                Src.Position = Src.Find("Code", Code)
+                                                C(F, "cmdNext").PerformClick()
+                                            End Sub
+                                 Pick(1) : Pick(11)
+                                 Assert.Equal({111, 113}, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))).Where(Function(X) X < 200).ToArray)
+                                 C(F, "cmdPrev").PerformClick()
+                                 Assert.Contains(11, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))))
+                                 Pick(11) : Pick(111)
+                                 Src.Position = Src.Find("Code", 11101)
+                                 C(F, "cmdOk").PerformClick()
+                                 Assert.Equal("11101", Clipboard.GetText)
+                             End Sub)
+    End Sub
 End Class
