@@ -14,7 +14,7 @@ Public Class InvSaleJobsTests
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
     End Function
 
-    ' As MainTests.FromRibbon, for a screen that speaks as it opens: returns what its opening showed.
+    ' As MainTests.FromRibbon, for a screen that speaks as it opens (or beside the dashboards the main window shows): returns what its opening showed.
     Private Shared Function Opened(ByVal Tab As String, ByVal Button As String, ByVal Check As Action(Of Form)) As List(Of String)
         Dim Shown As List(Of String) = Nothing
         Ui.Run(Sub()
@@ -25,7 +25,7 @@ Public Class InvSaleJobsTests
                        Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
                        Shown = Dialogs.Answering(Sub() Btn.PerformClick())
-                       Check(M.MdiChildren.Single)
+                       Check(M.MdiChildren.Last)
                    Finally
                        Dialogs.Answering(Sub() M.Close())
                    End Try
@@ -467,5 +467,55 @@ Public Class InvSaleJobsTests
                                  C(F, "cmdOk").PerformClick()
                                  Assert.Equal("11101", Clipboard.GetText)
                              End Sub)
+    End Sub
+
+    ' Runs an action answering Yes to each question it asks (Mono draws a message box as a form with its buttons); returns the texts shown.
+    Private Shared Function Confirming(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Ui.Run(Sub()
+                   Dim Tm As New Timer With {.Interval = 300}
+                   AddHandler Tm.Tick, Sub()
+                                           For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                               If F.GetType.Name.Contains("MessageBox") Then
+                                                   Dim Fld = F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                   Texts.Add(If(Fld Is Nothing, F.Text, CStr(Fld.GetValue(F))))
+                                                   Dim Yes = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                                                   If Yes Is Nothing Then F.Close() Else Yes.PerformClick()
+                                               End If
+                                           Next
+                                       End Sub
+                   Tm.Start()
+                   Try
+                       Act()
+                   Finally
+                       Tm.Dispose()
+                   End Try
+               End Sub)
+        Return Texts
+    End Function
+
+    ' Dashboards (frmManDashboard): the system's dashboards are listed; a renamed one is saved once confirmed, and a deleted one
+    ' leaves the list.
+    <Fact>
+    Public Sub DashboardIsRenamedThenDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Z_Dashboards Where ReportId = 9171" &
+                                   " Insert Into Z_Dashboards (ReportId, DashboardName, SysCode, OrderNo, Query, Dashboard) Values (9171, N'فروش روزانه', " & Pub1.objConnect.SystemCode & ", 1, N'Select 1', N'<Dashboard />')")
+               End Sub)
+        Opened("انبار", "داشبوردها",
+                             Sub(F)
+                                 Dim G = C(F, "grdManDashboards")
+                                 Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.TextMatrix(I, 1) = "9171")
+                                 Typed(G, R, 2, "فروش ماهانه")
+                                 G.Select(R, 2)
+                                 Assert.Contains("وضعیت ذخیره شد", Confirming(Sub() C(F, "cmdIns").PerformClick()))
+                                 Assert.Equal({"فروش ماهانه <Dashboard />"}, Rows("Select DashboardName, Dashboard From Z_Dashboards Where ReportId = 9171"))
+                                 R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.TextMatrix(I, 1) = "9171")
+                                 G.Select(R, 1)
+                                 Assert.Contains("حذف ردیف انچام شد ", Confirming(Sub() C(F, "cmdDel").PerformClick()))
+                                 Assert.DoesNotContain("9171", Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))))
+                             End Sub)
+        Assert.Empty(Rows("Select ReportId From Z_Dashboards Where ReportId = 9171"))
     End Sub
 End Class
