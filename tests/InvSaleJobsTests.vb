@@ -208,7 +208,7 @@ Public Class InvSaleJobsTests
     End Function
 
     ' The accounts tree (frmAccTree) grows one level at a time through its four dialogs: a subgroup under a group, a total
-    ' under it, a detail account under that and a sibling group; the subgroup is renamed; each shows in the rebuilt tree.
+    ' under it, a detail account under that and a sibling group; the subgroup is renamed; each shows in the rebuilt tree; a level with accounts is not deleted, the new group is.
     <Fact>
     Public Sub AccountTreeAddsEachLevelThroughItsDialog()
         Ui.Run(Sub()
@@ -244,10 +244,17 @@ Public Class InvSaleJobsTests
                                                                                                    End Sub))
                                  Assert.Equal("ساختار حسابها\ترازنامه اي \دارايي هاي جاري\بانكهاي داخلي\بانك ملي   9171\جاري شعبه مركزي   917101", T.TreeView1.Nodes.Find("Ast917101", True)(0).FullPath)
                                  Assert.Equal("R1", T.TreeView1.Nodes.Find("G97", True)(0).Parent.Name)
+                                 ' a level with accounts under it is not deleted; the new empty group is, once confirmed
+                                 Assert.Equal({"امکان حذف نمي باشد!"}, Picked(Of Form)(T, "SG917", T.mAccDel, Sub(D) D.Close()))
+                                 Dim N = T.TreeView1.Nodes.Find("G97", True)(0)
+                                 N.EnsureVisible()
+                                 Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+                                 Assert.Equal({"آيا مطمئن هستيد؟"}, Confirming(Sub() T.mAccDel.PerformClick()))
+                                 Assert.Empty(T.TreeView1.Nodes.Find("G97", True))
                              End Sub)
         Assert.Equal({"917 بانكهاي داخلي 1"}, Rows("Select SubGrpCode, SubGrpDesc, GrpCode From A_AccSubGroup Where SubGrpCode = 917"))
         Assert.Equal({"9171 917 917101 9171"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode, A.TotalAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 9171"))
-        Assert.Equal({"سرمايه گذاريها 1"}, Rows("Select GrpDesc, GrpType From A_AccGroup Where GrpCode = 97"))
+        Assert.Empty(Rows("Select GrpDesc From A_AccGroup Where GrpCode = 97"))
     End Sub
 
     ' Types a grid cell as a user does: starts its editor, writes, ends the edit.
