@@ -525,4 +525,35 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Empty(Rows("Select ReportId From Z_Dashboards Where ReportId = 9171"))
     End Sub
+
+    ' Account definition (frmAccDefinition): the balance-sheet groups and the first group's subgroups show as buttons and its
+    ' totals in the grid; a total added to the subgroup and a detail account added to that total show in the grids.
+    <Fact>
+    Public Sub AccountDefinitionAddsATotalAndItsDetailAccount()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 119001 Delete From A_TotalAccIdent Where TotalAccCode = 1190")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmAccDefinition)
+                                 Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+                                 Assert.Equal("دارايي هاي جاري 11", D.cmdSubGroup(0).Text & " " & D.cmdSubGroup(0).Tag)
+                                 Dim Totals = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).Select(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0))).ToList
+                                 Assert.Contains("111", Totals())
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                                       T.txtTotalAccCode.Text = "1190" : T.txtTotalAccDesc.Text = "پيش پرداختها"
+                                                                                                                       T.cmdSave.PerformClick()
+                                                                                                                   End Sub))
+                                 Dim R = Totals().IndexOf("1190") + 1
+                                 Assert.True(R > 0)
+                                 D.fgAccTotal.Select(R, 0)
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                                     A.txtAstAccCode.Text = "119001" : A.txtAstAccDesc.Text = "پيش پرداخت خريد"
+                                                                                                                     A.cmdSave.PerformClick()
+                                                                                                                 End Sub))
+                                 Assert.Equal("119001", D.fgAccDetails.get_TextMatrix(1, 0))
+                             End Sub)
+        Assert.Equal({"1190 11 119001"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 1190"))
+    End Sub
 End Class
