@@ -452,6 +452,7 @@ Public Class InvSaleJobsTests
                                  Assert.Equal({"ثبت با موفقیت انجام شد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                              End Sub)
         Assert.Equal({"12 2 02133334444"}, Rows("Select SharePer, VisitorPer, Tel From Inventory Where InvCode = 917"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917")) ' the login's branch list counts every branch
     End Sub
 
     ' Account search (frmAccSrch): the user walks down group, subgroup, total and detail account, and OK copies the detail
