@@ -238,3 +238,18 @@ CREATE VIEW GoodS
 AS
 SELECT G.*, C.CatName FROM Good G JOIN GoodCategory C ON C.CatCode = G.CatCode WHERE C.CatType = 3
 GO
+-- frmDiffrenceStock: per good of warehouse @InvCode in year @FinancYear, the stock the program keeps (GoodStock) beside the sum of its
+-- receipts less deliveries, where the two differ.
+CREATE PROCEDURE dbo.Z_diffrenceStock_Amount @FinancYear nvarchar(4), @InvCode int
+AS
+SELECT X.GoodCode, X.Stock, X.InOut, X.Stock - X.InOut AS Diff, G.GoodName, G.CountUnit
+FROM (SELECT GoodCode, SUM(Stock) AS Stock, SUM(InOut) AS InOut
+      FROM (SELECT S.GoodCode, S.Stock, 0 AS InOut FROM GoodStock S WHERE S.FinancYear = @FinancYear AND S.InvCode = @InvCode
+            UNION ALL
+            SELECT D.GoodCode, 0, CASE WHEN H.RDType = 1 THEN D.Amount ELSE -D.Amount END FROM GoodRecDlv D JOIN GoodRecDlvH H ON H.idRD = D.idRD
+            WHERE H.FinancYear = @FinancYear AND H.InvCode = @InvCode) U
+      GROUP BY GoodCode) X
+LEFT JOIN Good G ON G.GoodCode = X.GoodCode
+WHERE X.Stock <> X.InOut
+ORDER BY X.GoodCode
+GO

@@ -557,4 +557,27 @@ Public Class InvSaleJobsTests
                              End Sub)
         Assert.Equal({"1190 11 119001"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 1190"))
     End Sub
+
+    ' Stock differences (frmDiffrenceStock): for warehouse 1 it lists the goods whose kept stock differs from their receipts less deliveries.
+    <Fact>
+    Public Sub StockDifferencesListTheGoodsWhoseStockDiffersFromTheirLines()
+        Dim InOut As Double
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim Y = Pub1.objYear.Financyear
+                   SQLLib.ExecuteX("Delete From GoodRecDlv Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178 Delete From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9178, 101, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, FinancYear, 1, 9178, 1, N'1002', 3 From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178")
+                   SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
+                   SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
+                   InOut = CDbl(TestDb.Scalar("Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'" & Pub1.objYear.Financyear & "' And H.InvCode = 1 And D.GoodCode = N'1002'"))
+               End Sub)
+        MainTests.FromRibbon("انبار", "ليست مغايرت  موجودي فيزيکي طبق  برنامه و مجموع  وارده و صادره",
+                             Sub(F)
+                                 Dim G = C(F, "fgList")
+                                 C(F, "Inv").SelectedValue = CShort(1)
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "okbut").PerformClick()))
+                                 Assert.Equal({"1002 " & (InOut + 7) & " " & InOut & " 7"}, Enumerable.Range(1, G.Rows - 1).Select(Function(I) String.Join(" ", Enumerable.Range(1, 4).Select(Function(K) G.TextMatrix(I, K)))).ToArray)
+                             End Sub)
+    End Sub
 End Class
