@@ -589,8 +589,8 @@ BEGIN
     SET @OK = 1
 END
 GO
--- FrmSalesManager: issues the sale invoice of approved order @InidBase (I_spDRFactInsert) dated @FactDate and marks the prizes chosen
--- (@dtprize) as paid on it. @Ok 0 issued; 1 with @ErrDesc.
+-- FrmSalesManager: issues the sale invoice of approved order @InidBase (I_spDRFactInsert) dated @FactDate, marks the prizes chosen
+-- (@dtprize) as paid on it and delivers its goods. @Ok 0 issued; 1 with @ErrDesc.
 CREATE PROCEDURE dbo.I_spDRFactInsertFinal @InidBase int, @FactDate int, @Margin int, @InDelayFact int, @Award int, @ErrDesc nvarchar(500) OUTPUT,
     @Ok int OUTPUT, @UserCode int, @dtprize dbo.PrizeDetailID READONLY
 AS
@@ -607,6 +607,31 @@ BEGIN
         SELECT @FinancYear = FinancYear, @FactNo = FactNo FROM Fact_ref WHERE idGRDB = @InidBase AND TypeNo = 12
         UPDATE S_SalesPromotion SET FactType = 12, FinancYear = @FinancYear, FactNo = @FactNo, FactDate = @FactDate
         WHERE OrderOkID = @InidBase AND PrizeDetailID IN (SELECT PrizeDetailID FROM @dtprize)
+        -- The invoice's goods leave the centre's warehouse on a sale delivery (1803, lines against the approved request's lines) and its prize
+        -- goods on a prize delivery (1806), both kept with the invoice; goods without batches go out of batch 0 of the year.
+        DECLARE @Inv smallint, @Cust int, @OkNo int, @RDNo int, @idRD int
+        SELECT @Inv = InvCode, @Cust = DetailCode1, @OkNo = RDBaseNo FROM GRDBHeader WHERE idGRDB = @InidBase
+        SELECT @RDNo = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode, UserCode, FactType, FactYear, FactNo, BaseTypeNo, BaseYear, BaseNo)
+        VALUES (2, @FinancYear, @Inv, @RDNo, 1803, @FactDate, dbo.NtoD(@FactDate), @Cust, @UserCode, 12, @FinancYear, @FactNo, 1801, @FinancYear, @OkNo)
+        SELECT @idRD = idRD FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @RDNo
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BaseItemID, BaseItemRow, BatchNo, BatchYear)
+        SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, b.ItemRow, b.GoodCode, b.Amount, b.Fee, b.Amount * b.Fee, 1801, @FinancYear, @OkNo, b.Id, b.ItemRow, ISNULL(b.BatchNo, 0), ISNULL(b.BatchYear, @FinancYear)
+        FROM GoodRDBase b WHERE b.TypeNo = 1801 AND b.FinancYear = @FinancYear AND b.RDBaseNo = @OkNo
+        IF EXISTS (SELECT 1 FROM S_SalesPromotion WHERE OrderOkID = @InidBase AND FactNo = @FactNo AND ISNULL(GoodCode, '') <> '' AND ProQty > 0)
+        BEGIN
+            SET @RDNo = @RDNo + 1
+            INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode, UserCode, FactType, FactYear, FactNo, BaseTypeNo, BaseYear, BaseNo)
+            VALUES (2, @FinancYear, @Inv, @RDNo, 1806, @FactDate, dbo.NtoD(@FactDate), @Cust, @UserCode, 12, @FinancYear, @FactNo, 1801, @FinancYear, @OkNo)
+            SELECT @idRD = idRD FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @RDNo
+            INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BatchNo, BatchYear)
+            SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, p.RegID, p.GoodCode, p.ProQty, 0, 0, 1801, @FinancYear, @OkNo, 0, @FinancYear
+            FROM S_SalesPromotion p WHERE p.OrderOkID = @InidBase AND p.FactNo = @FactNo AND ISNULL(p.GoodCode, '') <> '' AND p.ProQty > 0
+        END
+        INSERT INTO G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc)
+        SELECT DISTINCT d.BatchYear, d.GoodCode, d.BatchNo, N'-' FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+        WHERE h.FactType = 12 AND h.FactYear = @FinancYear AND h.FactNo = @FactNo
+          AND NOT EXISTS (SELECT 1 FROM G_GoodBatch x WHERE x.FinancYear = d.BatchYear AND x.GoodCode = d.GoodCode AND x.BatchNo = d.BatchNo)
         SET @Ok = 0
     END
 END
@@ -625,3 +650,64 @@ RETURN (
     LEFT JOIN Inventory v ON v.InvCode = f.InvCode
     WHERE f.TypeNo = @TypeNo AND f.FinancYear = CAST(@FinancYear AS nvarchar(4)) AND f.FactNo = @FactNo
 )
+GO
+-- 011 A4 invoice (016 Invoice): invoices @FactNos (a comma list) of type @TypeNo at centre @InvCode dated @FDate to @TDate, a row per line in
+-- the columns DataInvoice reads: header, centre, customer (DetailAccDesc1 and his particulars), visitor, good; what the program keeps nowhere is NULL.
+CREATE FUNCTION dbo.FactfnChapInv_New6 (@TypeNo smallint, @FDate int, @TDate int, @InvCode int, @FactNos nvarchar(4000))
+RETURNS @Inv TABLE (
+    FactNo int, FactDate int, strFactDate nvarchar(200), InvCode smallint, InvName nvarchar(200), InvAdress nvarchar(200),
+    Postalcode nvarchar(200), DetailCode1 int, DetailAccDesc1 nvarchar(200), DetailCode2 int, DetailAccDesc2 nvarchar(200), FactPrice float,
+    AddTotal float, RedTotal float, GoodTotal float, Description nvarchar(200), PrintCount int, BaseTypeNo smallint,
+    BaseNo int, RDBaseNo int, strBaseDate nvarchar(200), FactCreditDays int, CreditDays float, InvNo int,
+    strInvDate nvarchar(200), GoodCode nvarchar(200), GoodName nvarchar(200), CountUnit nvarchar(200), SecondUnit nvarchar(200), GId int,
+    GName nvarchar(200), Amount float, Fee float, Price float, Totprice float, AddPercent float,
+    RedPercent float, RowDesc nvarchar(200), GoodFlag bit, compFlag bit, TTAC bit, ActArea nvarchar(20),
+    Address nvarchar(200), Tel nvarchar(200), EconomicCode nvarchar(200), CustomerEconomicCode nvarchar(200), FactoryAdd nvarchar(200), OtherSpec nvarchar(200),
+    Email nvarchar(200), Spec10 nvarchar(200), Spec11 nvarchar(200), Spec14 nvarchar(200), spec15 nvarchar(200), CityCode nvarchar(20),
+    VisitorMobile nvarchar(200), CompanyName nvarchar(200), BaseCredit nvarchar(50), Batchdesc nvarchar(50), BatchNo int, BatchYear nvarchar(4),
+    DebitCardNo nvarchar(50), factPriceText nvarchar(200), FactSerialNo nvarchar(50), JAmount float, JPrice float, JRDNo int,
+    JStrBatch nvarchar(50), JStrExp nvarchar(50), Mandeh float, MyDocChap nvarchar(50), MyEconomicCode nvarchar(50), MyFax nvarchar(50),
+    MyTel nvarchar(50), OfficeAdd nvarchar(200), Pfprice float, Puprice float, Sarresid nvarchar(50), strExpireDate nvarchar(10),
+    TotPriceText nvarchar(200), InvCardNo nvarchar(50), InvAccountNumber nvarchar(50), Sms nvarchar(200), FactorPreText nvarchar(500), Distributor nvarchar(200),
+    Temperature nvarchar(50), ManufacturerFinanceCode nvarchar(50), RefrigeratorDrug nvarchar(10), ChemotherapyDrug nvarchar(10), FactorBottomMessage nvarchar(500), BranchManagerName nvarchar(200),
+    EconomicCodeNew nvarchar(50), BranchEconomicCodeNew nvarchar(50), ShabnamNumber nvarchar(50), GLN nvarchar(50), GLNInv nvarchar(50), NagdiDarsad float
+)
+AS
+BEGIN
+    INSERT INTO @Inv (FactNo, FactDate, strFactDate, InvCode, InvName, InvAdress, Postalcode, DetailCode1, DetailAccDesc1, DetailCode2, DetailAccDesc2, FactPrice, AddTotal, RedTotal, GoodTotal, Description, PrintCount, BaseTypeNo, BaseNo, RDBaseNo, strBaseDate, FactCreditDays, CreditDays, InvNo, strInvDate, GoodCode, GoodName, CountUnit, SecondUnit, GId, GName, Amount, Fee, Price, Totprice, AddPercent, RedPercent, RowDesc, GoodFlag, compFlag, TTAC, ActArea, Address, Tel, EconomicCode, CustomerEconomicCode, FactoryAdd, OtherSpec, Email, Spec10, Spec11, Spec14, spec15, CityCode, VisitorMobile, CompanyName, BaseCredit, Batchdesc, BatchNo, BatchYear, DebitCardNo, factPriceText, FactSerialNo, JAmount, JPrice, JRDNo, JStrBatch, JStrExp, Mandeh, MyDocChap, MyEconomicCode, MyFax, MyTel, OfficeAdd, Pfprice, Puprice, Sarresid, strExpireDate, TotPriceText, InvCardNo, InvAccountNumber, Sms, FactorPreText, Distributor, Temperature, ManufacturerFinanceCode, RefrigeratorDrug, ChemotherapyDrug, FactorBottomMessage, BranchManagerName, EconomicCodeNew, BranchEconomicCodeNew, ShabnamNumber, GLN, GLNInv, NagdiDarsad)
+    SELECT CAST(f.FactNo AS int) AS FactNo, CAST(f.FactDate AS int) AS FactDate, f.StrDate AS strFactDate, CAST(f.InvCode AS smallint) AS InvCode, v.InvName,
+           v.Address AS InvAdress, v.Postalcode, CAST(f.DetailCode1 AS int) AS DetailCode1, d1.DetailAccDesc AS DetailAccDesc1, CAST(f.DetailCode2 AS int) AS DetailCode2,
+           d2.DetailAccDesc AS DetailAccDesc2, CAST(f.FactPrice AS float) AS FactPrice, CAST(f.AddTotal AS float) AS AddTotal, CAST(f.RedTotal AS float) AS RedTotal,
+           CAST(f.GoodTotal AS float) AS GoodTotal, f.Description, CAST(f.PrintCount AS int) AS PrintCount, CAST(f.BaseTypeNo AS smallint) AS BaseTypeNo,
+           CAST(f.BaseNo AS int) AS BaseNo, CAST(h.RDBaseNo AS int) AS RDBaseNo, h.StrDate AS strBaseDate, CAST(f.creditDays AS int) AS FactCreditDays,
+           CAST(f.creditDays AS float) AS CreditDays, CAST(NULL AS int) AS InvNo, f.StrDate AS strInvDate,
+           i.GoodCode, g.GoodName, g.CountUnit, g.SecondUnit, CAST(g.GID AS int) AS GId, gg.GName, CAST(i.Amount AS float) AS Amount, CAST(i.Fee AS float) AS Fee,
+           CAST(i.Price AS float) AS Price, CAST(i.TotPrice AS float) AS Totprice, CAST(i.AddPercent AS float) AS AddPercent, CAST(i.RedPercent AS float) AS RedPercent,
+           i.RowDesc, CAST(0 AS bit) AS GoodFlag, CAST(0 AS bit) AS compFlag, CAST(0 AS bit) AS TTAC,
+           CAST(c.ActArea AS nvarchar(20)) AS ActArea, c.Address, c.Tel, c.EconomicCode, c.EconomicCode AS CustomerEconomicCode, c.FactoryAdd, c.OtherSpec, c.EMail AS Email, c.Spec10, c.Spec11, c.Spec14,
+           c.Spec15 AS spec15, CAST(c.CityCode AS nvarchar(20)) AS CityCode, c.Mobile AS VisitorMobile, z.CompanyName,
+           CAST(NULL AS nvarchar(50)) AS BaseCredit, CAST(NULL AS nvarchar(50)) AS Batchdesc, CAST(NULL AS int) AS BatchNo, CAST(NULL AS nvarchar(4)) AS BatchYear,
+           CAST(NULL AS nvarchar(50)) AS DebitCardNo, CAST(NULL AS nvarchar(200)) AS factPriceText, CAST(NULL AS nvarchar(50)) AS FactSerialNo,
+           CAST(NULL AS float) AS JAmount, CAST(NULL AS float) AS JPrice, CAST(NULL AS int) AS JRDNo, CAST(NULL AS nvarchar(50)) AS JStrBatch, CAST(NULL AS nvarchar(50)) AS JStrExp,
+           CAST(NULL AS float) AS Mandeh, CAST(NULL AS nvarchar(50)) AS MyDocChap, CAST(NULL AS nvarchar(50)) AS MyEconomicCode, CAST(NULL AS nvarchar(50)) AS MyFax,
+           CAST(NULL AS nvarchar(50)) AS MyTel, CAST(NULL AS nvarchar(200)) AS OfficeAdd, CAST(NULL AS float) AS Pfprice, CAST(NULL AS float) AS Puprice,
+           CAST(NULL AS nvarchar(50)) AS Sarresid, CAST(NULL AS nvarchar(10)) AS strExpireDate, CAST(NULL AS nvarchar(200)) AS TotPriceText,
+           CAST(NULL AS nvarchar(50)) AS InvCardNo, CAST(NULL AS nvarchar(50)) AS InvAccountNumber, CAST(NULL AS nvarchar(200)) AS Sms, CAST(NULL AS nvarchar(500)) AS FactorPreText,
+           CAST(NULL AS nvarchar(200)) AS Distributor, CAST(NULL AS nvarchar(50)) AS Temperature, CAST(NULL AS nvarchar(50)) AS ManufacturerFinanceCode,
+           CAST(NULL AS nvarchar(10)) AS RefrigeratorDrug, CAST(NULL AS nvarchar(10)) AS ChemotherapyDrug, CAST(NULL AS nvarchar(500)) AS FactorBottomMessage,
+           CAST(NULL AS nvarchar(200)) AS BranchManagerName, CAST(NULL AS nvarchar(50)) AS EconomicCodeNew, CAST(NULL AS nvarchar(50)) AS BranchEconomicCodeNew,
+           CAST(NULL AS nvarchar(50)) AS ShabnamNumber, CAST(NULL AS nvarchar(50)) AS GLN, CAST(NULL AS nvarchar(50)) AS GLNInv, CAST(NULL AS float) AS NagdiDarsad
+    FROM Fact f
+    JOIN FactItem1 i ON i.TypeNo = f.TypeNo AND i.FinancYear = f.FinancYear AND i.FactNo = f.FactNo
+    LEFT JOIN Good g ON g.GoodCode = i.GoodCode
+    LEFT JOIN GoodGroup gg ON gg.GID = g.GID
+    LEFT JOIN Inventory v ON v.InvCode = f.InvCode
+    LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1
+    LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
+    LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = f.DetailCode1
+    LEFT JOIN GRDBHeader h ON h.idGRDB = f.idGRDB
+    CROSS JOIN (SELECT TOP 1 CompanyName FROM Z_Config) z
+    WHERE f.TypeNo = @TypeNo AND f.FactDate BETWEEN @FDate AND @TDate AND f.InvCode = @InvCode
+      AND CAST(f.FactNo AS nvarchar(20)) IN (SELECT Part FROM dbo.fnSplitString(@FactNos, ','))
+    RETURN
+END

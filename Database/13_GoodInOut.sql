@@ -82,6 +82,8 @@ CREATE TABLE GoodRecDlvH (
     idEstDoc int NULL,
     AutoDocNo int NULL,
     InsertDate datetime NOT NULL DEFAULT GETDATE(),
+    FactType smallint NULL, FactYear nvarchar(4) NULL, FactNo int NULL, -- 011: the invoice a delivery (1803, 1806) or return receipt (1810, 1811) goes with
+    BaseTypeNo smallint NULL, BaseYear nvarchar(4) NULL, BaseNo int NULL, -- and the approved request it was made from
     UNIQUE (RDType, FinancYear, InvCode, RDNo)
 )
 GO
@@ -204,7 +206,7 @@ SELECT h.idRD, d.RD_UID, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, t.
     d.BaseType, d.BaseInv, d.BaseTypeNo, d.BaseYear, d.BaseNo, d.BaseItemID, d.BaseItemRow, d.idBaseRD AS IdBaseRD, d.BatchNo, d.BatchYear,
     d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID,
     t.BackFlag, ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS CompeletedAmount, d.MatPrice, d.OverPrice, d.WagePrice,
-    ISNULL(t.PricingType, h.RDType) AS PricingType
+    ISNULL(t.PricingType, h.RDType) AS PricingType, h.FactType, h.FactYear, h.FactNo
 FROM GoodRecDlvH h
 JOIN GoodRecDlv d ON d.idRD = h.idRD
 LEFT JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo

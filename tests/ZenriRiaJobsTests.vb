@@ -5,13 +5,14 @@ Imports ZenriRia.DistributionSystem.Sales
 
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
-    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders or invoices left. Settlement type 1 offered to orders (014's type groups).
+    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders (014's type groups).
     Private Shared Sub Parties()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 = 9401)" &
                                    " Delete From Fact Where DetailCode1 = 9401 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 = 9401" &
+                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where DetailCode = 9401) Delete From GoodRecDlvH Where DetailCode = 9401" &
                                    " Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 94) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (94, N'مشتريان پخش', 2)" &
@@ -100,6 +101,8 @@ Public Class ZenriRiaJobsTests
             Sub(F)
                 Dim G = CType(Members.Field(F, "gridBasket"), Janus.Windows.GridEX.GridEX)
                 CType(Members.Field(F, "ucCustomer"), UCSelector).ID = "9401"
+                CType(Members.Field(F, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(F, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
                 Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(F, "radMenuItem1"), ToolStripItem).PerformClick()))
                 Assert.Equal({No & " 9401 9402 7000"}, Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", {"FactNo", "DetailCode1", "DetailCode2", "Total"}.Select(Function(C) G.GetRow(I).Cells(C).Value))).ToArray)
                 G.Row = 0
@@ -193,6 +196,33 @@ Public Class ZenriRiaJobsTests
                 Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
                 Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(M, "radMenuRetMain"), ToolStripMenuItem).DropDownItems(0).PerformClick()))
                 Assert.Equal({"مانده مشتری با این سفارش از اعتبار او بیشتر است"}, Enumerable.Range(0, Ok.RowCount).Where(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401").Select(Function(I) CStr(Ok.GetRow(I).Cells("ErrorDesc").Value)))
+            End Sub)
+    End Sub
+
+    ' مديريت فروش, invoices tab (the invoice's goods delivered with it): the invoice ticked and "چاپ A4 / فاکتور فروش" previews its two copies (016)
+    ' with each line, its QR code and 7000 in all. (Its print, which counts the print on the invoice (010), needs a printer.)
+    <Fact>
+    Public Sub A4InvoicePreviewsEachLineWithItsQrCode()
+        Parties()
+        Dim No = Invoiced()
+        Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                CType(Members.Field(M, "ucCustomerFact"), UCSelector).ID = "9401"
+                CType(Members.Field(M, "jalnetixCalendar3"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(M, "jalnetixCalendar4"), JALNETIXCalendar).TextDate = Pub1.curDate
+                Assert.Empty(Dialogs.Answering(Sub() Click(M, "radMenuItem16")))
+                Dim G = CType(Members.Field(M, "gridFact"), Janus.Windows.GridEX.GridEX)
+                G.Row = 0
+                G.GetRow(0).IsChecked = True
+                Assert.Empty(Dialogs.Answering(Sub() Click(M, "radMenuItem26")))
+                Dim V = Application.OpenForms.Cast(Of Form).Last
+                Dim Cells = V.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells.Cast(Of DataGridViewCell).Select(Function(C) CStr(C.Value)).ToArray).ToList
+                Dim Head = Cells.First(Function(R) R.Contains("GoodCode"))
+                Dim Lines = Cells.Where(Function(R) R(Array.IndexOf(Head, "GoodCode")) Like "Z940#").ToList
+                Assert.Equal({"Z9401 3", "Z9402 2", "Z9401 3", "Z9402 2"}, Lines.Select(Function(R) R(Array.IndexOf(Head, "GoodCode")) & " " & R(Array.IndexOf(Head, "Amount"))))
+                Assert.All(Lines, Sub(R) Assert.Equal("System.Drawing.Bitmap", R(Array.IndexOf(Head, "QRcode"))))
+                Assert.All(Lines, Sub(R) Assert.Equal("7,000", R(Array.IndexOf(Head, "FactPrice"))))
+                V.Close()
             End Sub)
     End Sub
 End Class

@@ -190,7 +190,9 @@ class Engine
                 Exec($"CREATE TEMP TABLE {Translator.Quote(tv)} {TableBody(r.T, r.ColsA, r.ColsB, out _)}");
                 f.Temps.Add(tv);
                 RunStmts(r.Body, new Output(new TdsWriter(), null));
-                Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS SELECT * FROM {Translator.Quote(f.TableVars[r.TableVar])}", new Translated(), false);
+                // The table variable itself becomes the result, so its columns keep their declared types (a copy would keep only SQLite's affinities).
+                Exec($"ALTER TABLE temp.{Translator.Quote(f.TableVars[r.TableVar])} RENAME TO {Translator.Quote(name)}");
+                f.Temps.Remove(f.TableVars[r.TableVar]);
             }
         }
         finally { DropTemps(f); frame = keep; }
