@@ -628,6 +628,8 @@ BEGIN
             SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, p.RegID, p.GoodCode, p.ProQty, 0, 0, 1801, @FinancYear, @OkNo, 0, @FinancYear
             FROM S_SalesPromotion p WHERE p.OrderOkID = @InidBase AND p.FactNo = @FactNo AND ISNULL(p.GoodCode, '') <> '' AND p.ProQty > 0
         END
+        UPDATE Fact SET BaseTypeNo = 1803, BaseYear = @FinancYear, BaseNo = (SELECT MIN(RDNo) FROM GoodRecDlvH WHERE FactType = 12 AND FactYear = @FinancYear AND FactNo = @FactNo AND TypeNo = 1803)
+        WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         INSERT INTO G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc)
         SELECT DISTINCT d.BatchYear, d.GoodCode, d.BatchNo, N'-' FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
         WHERE h.FactType = 12 AND h.FactYear = @FinancYear AND h.FactNo = @FactNo
@@ -710,4 +712,119 @@ BEGIN
     WHERE f.TypeNo = @TypeNo AND f.FactDate BETWEEN @FDate AND @TDate AND f.InvCode = @InvCode
       AND CAST(f.FactNo AS nvarchar(20)) IN (SELECT Part FROM dbo.fnSplitString(@FactNos, ','))
     RETURN
+END
+GO
+-- 011 sales returns (FrmFactReturnEntry, FrmConfirmFactReturn, FrmFactReturnHeader)
+-- The goods of an invoice (dbo.ProductID), a return's lines (invoice lines with the quantity taken back, RetQty) and the goods and prize goods
+-- confirmed for a return.
+CREATE TYPE dbo.ProductID AS TABLE (GoodCode nvarchar(30) NULL)
+GO
+CREATE TYPE dbo.ReturnFactTable AS TABLE (GoodCode nvarchar(30) NULL, BatchNo int NULL, BatchYear nvarchar(4) NULL, Amount decimal(18, 3) NULL, Fee decimal(18, 2) NULL, RetQty decimal(18, 3) NULL)
+GO
+CREATE TYPE dbo.GoodBatchReturn AS TABLE (GoodCode nvarchar(30) NULL, GoodName nvarchar(200) NULL, batchDsc nvarchar(100) NULL, BatchNo int NULL, BatchYear nvarchar(4) NULL,
+    Amount decimal(18, 3) NULL, DisAmount decimal(18, 3) NULL)
+GO
+CREATE TYPE dbo.GoodBatchReturnPromotion AS TABLE (GoodCode nvarchar(30) NULL, GoodName nvarchar(200) NULL, batchDsc nvarchar(100) NULL, BatchNo int NULL, BatchYear nvarchar(4) NULL,
+    ProQty decimal(18, 3) NULL, ProAmount decimal(18, 3) NULL)
+GO
+-- FrmFactReturnEntry: the goods of @Goods that may not be taken back on @date from the centre @DSID, visitor, customer or his group (S_ProhibitGoodRet).
+CREATE PROCEDURE dbo.S_Sp_CheckProhibitGoodSRet @Goods dbo.ProductID READONLY, @date char(10), @DSID int, @VisitorID int, @CustomerID int
+AS
+BEGIN
+    SELECT DISTINCT p.GoodCode, g.GoodName, p.StartDate, p.EndDate, p.Description
+    FROM S_ProhibitGoodRet p LEFT JOIN Good g ON g.GoodCode = p.GoodCode
+    WHERE p.StatusID = 1 AND RTRIM(@date) BETWEEN p.StartDate AND p.EndDate AND p.GoodCode IN (SELECT GoodCode FROM @Goods)
+      AND ((p.PGroupID = 3 AND p.PCode = CAST(@DSID AS nvarchar(20))) OR (p.PGroupID = 4 AND p.PCode = CAST(@VisitorID AS nvarchar(20)))
+        OR (p.PGroupID = 5 AND p.PCode = CAST(@CustomerID AS nvarchar(20)))
+        OR (p.PGroupID = 6 AND p.PGroupDesc = (SELECT c.EMail FROM CompanyPersonIdent c WHERE c.CompanyCode = @CustomerID)))
+END
+GO
+-- FrmFactReturnEntry: the prize goods of invoice @FactNo of @FactYear to take back with the return @tblRet: a prize whose condition's basket
+-- goods, less what was and is now taken back, fall under the quantity the condition asks for goes back whole, out of the prize delivery (1806).
+CREATE PROCEDURE dbo.S_Get_SalesPromotionReturn @tblRet dbo.ReturnFactTable READONLY, @FactNo int, @FactYear int
+AS
+BEGIN
+    SELECT d.GoodCode, g.GoodName, b.batchDsc, d.BatchNo, d.BatchYear, CAST(p.ProAmount AS float) AS ProAmount, CAST(p.ProQty AS float) AS ProQty,
+           CAST(d.Amount - ISNULL((SELECT SUM(r.Amount) FROM GoodRecDlvV r WHERE r.TypeNo = 1811 AND r.BaseNo = d.BaseNo AND r.BaseYear = d.BaseYear AND r.GoodCode = d.GoodCode), 0) AS float) AS Amount
+    FROM S_SalesPromotion p
+    JOIN S_PromotionConditions c ON c.ConditionID = p.ConditionID
+    JOIN GoodRecDlvV d ON d.TypeNo = 1806 AND d.FactType = 12 AND d.FactNo = @FactNo AND d.FactYear = CAST(@FactYear AS nvarchar(4)) AND d.GoodCode = p.GoodCode
+    LEFT JOIN Good g ON g.GoodCode = d.GoodCode
+    LEFT JOIN G_GoodBatch b ON b.FinancYear = d.BatchYear AND b.GoodCode = d.GoodCode AND b.BatchNo = d.BatchNo
+    WHERE p.FactType = 12 AND p.FactNo = @FactNo AND p.FinancYear = CAST(@FactYear AS nvarchar(4)) AND ISNULL(p.ProQty, 0) > 0
+      AND ISNULL((SELECT SUM(t.Amount - t.RetQty) FROM @tblRet t WHERE t.GoodCode IN (SELECT x.GoodCode FROM S_PromotionConditionBasket x WHERE x.ConditionID = c.ConditionID)), 0)
+        - ISNULL((SELECT SUM(r.Amount) FROM GoodRecDlvV r WHERE r.TypeNo = 1810 AND r.BaseNo = d.BaseNo AND r.BaseYear = d.BaseYear
+                  AND r.GoodCode IN (SELECT x.GoodCode FROM S_PromotionConditionBasket x WHERE x.ConditionID = c.ConditionID)), 0) < ISNULL(c.Amount, 0)
+    ORDER BY d.GoodCode, d.BatchNo
+END
+GO
+-- FrmConfirmFactReturn: the return of invoice @FBaseNo of @FBaseYear (issued on approved request @InidBase): a return invoice (13) of the lines
+-- taken back (@tblRet, RetQty at the invoice's fee), the goods received back (1810, against the request's lines) and the prize goods (1811),
+-- kept with the return invoice. @OK 0 saved; 1 with @ErrDesc.
+CREATE PROCEDURE dbo.S_InsertFactReturnNew @dtProdReturn dbo.GoodBatchReturn READONLY, @InidBase int, @UserCode int, @OK int OUTPUT,
+    @dtProdPromotionReturn dbo.GoodBatchReturnPromotion READONLY, @ErrDesc nvarchar(500) OUTPUT, @tblRet dbo.ReturnFactTable READONLY,
+    @FBaseNo int, @FBaseYear int, @TGCode int, @Desc nvarchar(500)
+AS
+BEGIN
+    DECLARE @Year nvarchar(4) = CAST(@FBaseYear AS nvarchar(4)), @Date int = dbo.SDateN(GETDATE()), @No int, @Inv smallint, @Cust int, @Vis int, @OkNo int, @RDNo int, @idRD int
+    SET @OK = 1
+    SELECT @Inv = InvCode, @Cust = DetailCode1, @Vis = DetailCode2 FROM Fact WHERE TypeNo = 12 AND FinancYear = @Year AND FactNo = @FBaseNo
+    SELECT @OkNo = RDBaseNo FROM GRDBHeader WHERE idGRDB = @InidBase
+    IF @Inv IS NULL OR @OkNo IS NULL
+        SET @ErrDesc = N'فاکتور فروش یافت نشد'
+    ELSE IF NOT EXISTS (SELECT 1 FROM @tblRet WHERE RetQty > 0)
+        SET @ErrDesc = N'تعداد برگشتی وارد نشده است'
+    ELSE IF EXISTS (SELECT 1 FROM @tblRet t WHERE t.RetQty > ISNULL((SELECT SUM(CASE v.TypeNo WHEN 1803 THEN v.Amount ELSE -v.Amount END) FROM GoodRecDlvV v
+                    WHERE v.TypeNo IN (1803, 1810) AND v.BaseTypeNo = 1801 AND v.BaseYear = @Year AND v.BaseNo = @OkNo AND v.GoodCode = t.GoodCode AND ISNULL(v.BatchNo, 0) = ISNULL(t.BatchNo, 0)), 0))
+        SET @ErrDesc = N'تعداد برگشتی از تعداد قابل برگشت بیشتر است'
+    ELSE
+    BEGIN
+        SELECT @No = ISNULL(MAX(FactNo), 0) + 1 FROM Fact WHERE TypeNo = 13 AND FinancYear = @Year
+        INSERT INTO FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, Fee, Price, TotPrice)
+        SELECT 13, @Year, @No, (SELECT COUNT(*) FROM @tblRet x WHERE x.RetQty > 0 AND (x.GoodCode < t.GoodCode OR (x.GoodCode = t.GoodCode AND ISNULL(x.BatchNo, 0) <= ISNULL(t.BatchNo, 0)))),
+               t.GoodCode, t.RetQty, t.Fee, t.RetQty * t.Fee, t.RetQty * t.Fee
+        FROM @tblRet t WHERE t.RetQty > 0
+        INSERT INTO Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, DetailCode2, InvCode, FactPrice, FactSign, Description, UserCode, SysCode, idGRDB, TGCode, BaseTypeNo, BaseYear, BaseNo)
+        SELECT 13, @Year, @No, @Date, dbo.NtoD(@Date), @Cust, @Vis, @Inv, ISNULL((SELECT SUM(TotPrice) FROM FactItem1 WHERE TypeNo = 13 AND FinancYear = @Year AND FactNo = @No), 0),
+               1, @Desc, @UserCode, 16, @InidBase, @TGCode, 12, @Year, @FBaseNo
+        SELECT @RDNo = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Year AND InvCode = @Inv
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode, UserCode, TGCode, Description, FactType, FactYear, FactNo, BaseTypeNo, BaseYear, BaseNo)
+        VALUES (1, @Year, @Inv, @RDNo, 1810, @Date, dbo.NtoD(@Date), @Cust, @UserCode, @TGCode, @Desc, 13, @Year, @No, 1801, @Year, @OkNo)
+        SELECT @idRD = idRD FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Year AND InvCode = @Inv AND RDNo = @RDNo
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BaseItemID, BaseItemRow, BatchNo, BatchYear)
+        SELECT @idRD, 1, @Year, @Inv, @RDNo, i.FactRowId, i.GoodCode, i.Amount, i.Fee, i.Price, 1801, @Year, @OkNo, b.Id, b.ItemRow, ISNULL(t.BatchNo, 0), ISNULL(t.BatchYear, @Year)
+        FROM FactItem1 i JOIN @tblRet t ON t.GoodCode = i.GoodCode AND t.RetQty = i.Amount
+        LEFT JOIN GoodRDBase b ON b.TypeNo = 1801 AND b.FinancYear = @Year AND b.RDBaseNo = @OkNo AND b.GoodCode = i.GoodCode
+        WHERE i.TypeNo = 13 AND i.FinancYear = @Year AND i.FactNo = @No
+        IF EXISTS (SELECT 1 FROM @dtProdPromotionReturn WHERE ProQty > 0)
+        BEGIN
+            SET @RDNo = @RDNo + 1
+            INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode, UserCode, TGCode, Description, FactType, FactYear, FactNo, BaseTypeNo, BaseYear, BaseNo)
+            VALUES (1, @Year, @Inv, @RDNo, 1811, @Date, dbo.NtoD(@Date), @Cust, @UserCode, @TGCode, @Desc, 13, @Year, @No, 1801, @Year, @OkNo)
+            SELECT @idRD = idRD FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Year AND InvCode = @Inv AND RDNo = @RDNo
+            INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BatchNo, BatchYear)
+            SELECT @idRD, 1, @Year, @Inv, @RDNo, (SELECT COUNT(*) FROM @dtProdPromotionReturn x WHERE x.ProQty > 0 AND x.GoodCode <= p.GoodCode), p.GoodCode, p.ProQty, 0, 0, 1801, @Year, @OkNo,
+                   ISNULL(p.BatchNo, 0), ISNULL(p.BatchYear, @Year)
+            FROM @dtProdPromotionReturn p WHERE p.ProQty > 0
+        END
+        SET @OK = 0
+    END
+END
+GO
+-- FrmFactReturnHeader: deletes return invoice (13) or sale invoice (12) @FactNo of @FinancYear with the goods received or delivered with it.
+-- An invoice already posted to a voucher (TempDocNo) stays. @OK 1 done (nothing left to delete); 0 with @ErrorMessage.
+CREATE PROCEDURE dbo.Fact_DeleteNew @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @TypeNo int, @FinancYear nvarchar(4), @FactNo int
+AS
+BEGIN
+    SET @OK = 0
+    IF EXISTS (SELECT 1 FROM Fact WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo AND ISNULL(TempDocNo, 0) <> 0)
+        SET @ErrorMessage = N'برای این فاکتور سند صادر شده است و قابل حذف نیست'
+    ELSE
+    BEGIN
+        DELETE FROM GoodRecDlv WHERE idRD IN (SELECT idRD FROM GoodRecDlvH WHERE FactType = @TypeNo AND FactYear = @FinancYear AND FactNo = @FactNo)
+        DELETE FROM GoodRecDlvH WHERE FactType = @TypeNo AND FactYear = @FinancYear AND FactNo = @FactNo
+        DELETE FROM FactItem1 WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo
+        DELETE FROM Fact WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo
+        SET @OK = 1
+    END
 END

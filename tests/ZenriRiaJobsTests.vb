@@ -5,7 +5,7 @@ Imports ZenriRia.DistributionSystem.Sales
 
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
-    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders (014's type groups).
+    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups).
     Private Shared Sub Parties()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
@@ -22,7 +22,8 @@ Public Class ZenriRiaJobsTests
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)" &
                                    " If Not Exists (Select 1 From TypeGroups Where TGCode = 1) Insert Into TypeGroups (TGCode, TGName) Values (1, N'نقدي')" &
-                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)")
+                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)" &
+                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 2 And TypeNo = 1810) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (2, 1810, 1)")
                End Sub)
     End Sub
 
@@ -224,5 +225,41 @@ Public Class ZenriRiaJobsTests
                 Assert.All(Lines, Sub(R) Assert.Equal("7,000", R(Array.IndexOf(Head, "FactPrice"))))
                 V.Close()
             End Sub)
+    End Sub
+
+    ' مدیریت فاکتورهای برگشتی, new: of the invoice picked by centre and customer, 4 x Z9401 is refused (3 sold), 1 x Z9401 is taken back: a return
+    ' invoice (13) of 1 x 1000 with its receipt (1810) of the good, listed against the invoice; deleting it leaves nothing of it.
+    <Fact>
+    Public Sub PartOfAnInvoiceIsReturnedAndTheReturnDeleted()
+        Parties()
+        Dim No = Invoiced()
+        Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
+                        CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
+                        Dim C = CType(Members.Field(E, "cmbFact"), ComboBox)
+                        Assert.Equal(1, C.Items.Count)
+                        Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
+                        Dim Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                        G.GetRow(Row).Cells("RetQty").Value = 4
+                        Assert.Equal({"تعداد برگشتی نباید از تعداد قابل برگشت بیشتر باشد"}, Dialogs.Answering(Sub() Click(E, "btnCheck")))
+                        G.GetRow(Row).Cells("RetQty").Value = 1
+                        Assert.Empty(Dialogs.Answering(Sub() Click(E, "btnCheck")))
+                        Dialogs.Answering(Of FrmConfirmFactReturn)(Sub() Click(E, "btnOk"), Sub(F) Dialogs.Answering(Sub() Click(F, "btnOk")))
+                    End Sub)
+                Dim L = CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"9401 " & No & " 1000"}, Enumerable.Range(0, L.RowCount).Select(Function(I) String.Format("{0} {1} {2}", L.GetRow(I).Cells("DetailCode1").Value, L.GetRow(I).Cells("BaseFactNo").Value, L.GetRow(I).Cells("Total").Value)))
+            End Sub)
+        Assert.Equal({"Z9401 1 1000"}, Rows("Select i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 13 And f.DetailCode1 = 9401"))
+        Assert.Equal({"1 1810 Z9401 1"}, Rows("Select h.RDType, h.TypeNo, d.GoodCode, d.Amount From GoodRecDlvH h Join GoodRecDlv d On d.idRD = h.idRD Where h.FactType = 13 And h.DetailCode = 9401"))
+        Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Sub() Click(H, "radMenuItem1"))
+                CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX).Row = 0
+                Assert.Equal({"آیا برای حذف برگشتی مطمئن هستید؟"}, Dialogs.Answering(Sub() Click(H, "radMenuItem4")))
+            End Sub)
+        Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401 Union All Select 1 From GoodRecDlvH Where FactType = 13 And DetailCode = 9401"))
     End Sub
 End Class

@@ -17,7 +17,7 @@ namespace ZenriRia.DistributionSystem.Sales
             txtRDNo = new System.Windows.Forms.TextBox { Width = 80 };
             chkThisYear = new System.Windows.Forms.CheckBox { Text = "سال جاری", AutoSize = true, Checked = true };
             label2 = new System.Windows.Forms.Label { Text = "فاکتور:", AutoSize = true };
-            cmbFact = new System.Windows.Forms.ComboBox { Width = 260, DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList };
+            cmbFact = new System.Windows.Forms.ComboBox { Width = 260, DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, ValueMember = "FactNo", DisplayMember = "DisplayMember" };
             cmbTypr = new System.Windows.Forms.Label { Text = "نوع برگشت:", AutoSize = true };
             cmbType = new System.Windows.Forms.ComboBox { Width = 160, DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList };
             label6 = new System.Windows.Forms.Label { Text = "شرح:", AutoSize = true };
