@@ -206,7 +206,7 @@ SELECT h.idRD, d.RD_UID, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, t.
     d.BaseType, d.BaseInv, d.BaseTypeNo, d.BaseYear, d.BaseNo, d.BaseItemID, d.BaseItemRow, d.idBaseRD AS IdBaseRD, d.BatchNo, d.BatchYear,
     d.prodGoodCode AS ProdGoodCode, d.prodBatchNo AS ProdBatchNo, d.prodBatchYear AS ProdBatchYear, d.LcnCodeS, d.LcnID,
     t.BackFlag, ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS CompeletedAmount, d.MatPrice, d.OverPrice, d.WagePrice,
-    ISNULL(t.PricingType, h.RDType) AS PricingType, h.FactType, h.FactYear, h.FactNo
+    ISNULL(t.PricingType, h.RDType) AS PricingType, h.FactType, h.FactYear, h.FactNo, g.CatCode, t.RDClassCode, CAST(SUBSTRING(h.StrDate, 6, 2) AS int) AS RDMonth
 FROM GoodRecDlvH h
 JOIN GoodRecDlv d ON d.idRD = h.idRD
 LEFT JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo

@@ -82,11 +82,11 @@ Public Class ZenriRiaJobsTests
                 NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})
                 Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
                 Dialogs.Answering(Sub() Click(M, "radMenuItem1"))
-                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Dialogs.Answering(Sub() Click(M, "radMenuItem7"))
                 Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
                 Dialogs.Answering(Sub() Click(M, "radMenuRetMain"))
-                Ok.Row = Enumerable.Range(0, Ok.RowCount).Single(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                Ok.Row = Enumerable.Range(0, Ok.RowCount).Single(Function(I) Convert.ToString(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Ok.CurrentRow.Cells(1).Value = True
                 Dialogs.Answering(Sub() Click(M, "radMenuItem13"))
             End Sub)
@@ -192,11 +192,11 @@ Public Class ZenriRiaJobsTests
                 NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})
                 Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
                 Dialogs.Answering(Sub() Click(M, "radMenuItem1"))
-                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Dialogs.Answering(Sub() Click(M, "radMenuItem7"))
                 Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
                 Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(M, "radMenuRetMain"), ToolStripMenuItem).DropDownItems(0).PerformClick()))
-                Assert.Equal({"مانده مشتری با این سفارش از اعتبار او بیشتر است"}, Enumerable.Range(0, Ok.RowCount).Where(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401").Select(Function(I) CStr(Ok.GetRow(I).Cells("ErrorDesc").Value)))
+                Assert.Equal({"مانده مشتری با این سفارش از اعتبار او بیشتر است"}, Enumerable.Range(0, Ok.RowCount).Where(Function(I) Convert.ToString(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401").Select(Function(I) CStr(Ok.GetRow(I).Cells("ErrorDesc").Value)))
             End Sub)
     End Sub
 
@@ -261,5 +261,21 @@ Public Class ZenriRiaJobsTests
                 Assert.Equal({"آیا برای حذف برگشتی مطمئن هستید؟"}, Dialogs.Answering(Sub() Click(H, "radMenuItem4")))
             End Sub)
         Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401 Union All Select 1 From GoodRecDlvH Where FactType = 13 And DetailCode = 9401"))
+    End Sub
+
+    ' گزارش عملکرد ویزیتورها over the working day: visitor 9402's row holds his invoice of 5 goods for 7000 and no return.
+    <Fact>
+    Public Sub VisitorReportSumsTheInvoiceOfTheVisitor()
+        Parties()
+        Invoiced()
+        Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesVisitor)("گزارش عملکرد ویزیتورها",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                Assert.Empty(Dialogs.Answering(Sub() Click(R, "btnOk")))
+                Dim G = CType(Members.Field(R, "gridVisitor"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"1 5 7000 0"}, Enumerable.Range(0, G.RowCount).Where(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode2").Value) = "9402").
+                             Select(Function(I) String.Join(" ", {"CountFact", "SumAmount", "SumPrice", "RetPrice"}.Select(Function(C) CDbl(G.GetRow(I).Cells(C).Value)))))
+            End Sub)
     End Sub
 End Class
