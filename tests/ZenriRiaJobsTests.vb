@@ -278,4 +278,21 @@ Public Class ZenriRiaJobsTests
                              Select(Function(I) String.Join(" ", {"CountFact", "SumAmount", "SumPrice", "RetPrice"}.Select(Function(C) CDbl(G.GetRow(I).Cells(C).Value)))))
             End Sub)
     End Sub
+
+    ' 001 ساخت دیسک کلر (دريافت و پرداخت): a date picked for its "to" box is spelt out in words on the box (001's number-to-words).
+    <Fact>
+    Public Sub ClearingDiskDateIsSpeltInWords()
+        MainTests.FromRibbon("دريافت و پرداخت", "ساخت دیسک کلر",
+            Sub(F)
+                Dim C = CType(Members.Field(F, "txtToDate"), AcountExplorer.IDMCalendar)
+                Dim T = CType(Members.Field(C, "toolTip1"), ToolTip)
+                Dim Said = New List(Of String)
+                For Each D In {({1405, 9, 24}), ({1403, 1, 13}), ({1399, 12, 30})}
+                    C.CurrentDateTime = New Globalization.PersianCalendar().ToDateTime(D(0), D(1), D(2), 0, 0, 0, 0)
+                    Said.Add(C.TextDate & " " & T.GetToolTip(CType(Members.Field(C, "lblDayText"), Control)))
+                Next
+                Assert.Equal({"1405/09/24 سه شنبه : بیست و چهارم آذر ماه یک هزار و چهارصد و پنج", "1403/01/13 دوشنبه : سیزدهم فروردین ماه یک هزار و چهارصد و سه",
+                              "1399/12/30 شنبه : سیم اسفند ماه یک هزار و سیصد و نود و نه"}, Said)
+            End Sub)
+    End Sub
 End Class
