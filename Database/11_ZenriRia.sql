@@ -618,6 +618,7 @@ BEGIN
         INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BaseItemID, BaseItemRow, BatchNo, BatchYear)
         SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, b.ItemRow, b.GoodCode, b.Amount, b.Fee, b.Amount * b.Fee, 1801, @FinancYear, @OkNo, b.Id, b.ItemRow, ISNULL(b.BatchNo, 0), ISNULL(b.BatchYear, @FinancYear)
         FROM GoodRDBase b WHERE b.TypeNo = 1801 AND b.FinancYear = @FinancYear AND b.RDBaseNo = @OkNo
+        UPDATE Fact SET BaseTypeNo = 1803, BaseYear = @FinancYear, BaseNo = @RDNo WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         IF EXISTS (SELECT 1 FROM S_SalesPromotion WHERE OrderOkID = @InidBase AND FactNo = @FactNo AND ISNULL(GoodCode, '') <> '' AND ProQty > 0)
         BEGIN
             SET @RDNo = @RDNo + 1
@@ -628,8 +629,6 @@ BEGIN
             SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, p.RegID, p.GoodCode, p.ProQty, 0, 0, 1801, @FinancYear, @OkNo, 0, @FinancYear
             FROM S_SalesPromotion p WHERE p.OrderOkID = @InidBase AND p.FactNo = @FactNo AND ISNULL(p.GoodCode, '') <> '' AND p.ProQty > 0
         END
-        UPDATE Fact SET BaseTypeNo = 1803, BaseYear = @FinancYear, BaseNo = (SELECT MIN(RDNo) FROM GoodRecDlvH WHERE FactType = 12 AND FactYear = @FinancYear AND FactNo = @FactNo AND TypeNo = 1803)
-        WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         INSERT INTO G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc)
         SELECT DISTINCT d.BatchYear, d.GoodCode, d.BatchNo, N'-' FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
         WHERE h.FactType = 12 AND h.FactYear = @FinancYear AND h.FactNo = @FactNo

@@ -41,7 +41,8 @@ namespace Telerik.WinControls
     public class RadItem : ToolStripMenuItem
     {
         public RadFitToSizeMode FitToSizeMode { get; set; }
-        public new Rectangle Bounds { get; set; }
+        // The designer gives a fixed-size item (AutoSize false) its size here.
+        public new Rectangle Bounds { get => base.Bounds; set => Size = value.Size; }
     }
 
     // What every control of the suite has: a theme name (held only).
