@@ -13,7 +13,7 @@ Public Class ZenriRiaJobsTests
                                    " Delete From Fact Where DetailCode1 = 9401 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 = 9401" &
                                    " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where DetailCode = 9401) Delete From GoodRecDlvH Where DetailCode = 9401" &
-                                   " Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 94) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (94, N'مشتريان پخش', 2)" &
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
@@ -294,5 +294,22 @@ Public Class ZenriRiaJobsTests
                 Assert.Equal({"1405/09/24 سه شنبه : بیست و چهارم آذر ماه یک هزار و چهارصد و پنج", "1403/01/13 دوشنبه : سیزدهم فروردین ماه یک هزار و چهارصد و سه",
                               "1399/12/30 شنبه : سیم اسفند ماه یک هزار و سیصد و نود و نه"}, Said)
             End Sub)
+    End Sub
+
+    ' مدیریت ممنوعیت دریافت جایزه: customer 9401 listed, his link "ثبت ممنوعیت دریافت جایزه" clicked bars him from prizes; a second click is refused.
+    <Fact>
+    Public Sub CustomerIsBarredFromPrizesOnce()
+        Parties()
+        Screen(Of ZenriRia.DistributionSystem.Customer.FrmDenyAssignPromotionToCustomer)("مدیریت ممنوعیت دریافت جایزه",
+            Sub(D)
+                CType(Members.Field(D, "ucCustomer"), UCSelector).ID = "9401"
+                Assert.Empty(Dialogs.Answering(Sub() Click(D, "btnOk")))
+                Dim G = CType(Members.Field(D, "gridBatch"), Janus.Windows.GridEX.GridEX)
+                Dim Link = New DataGridViewCellEventArgs(G.Columns("Op").Index, 0)
+                G.Row = 0
+                Assert.Equal({"آیا برای ممنوعیت مشتری انتخابی مطمئن هستید؟"}, Dialogs.Answering(Sub() Members.Invoke(G, "OnCellContentClick", Link)))
+                Assert.Equal({"آیا برای ممنوعیت مشتری انتخابی مطمئن هستید؟", "این مشتری هم اکنون از دریافت جایزه ممنوع است"}, Dialogs.Answering(Sub() Members.Invoke(G, "OnCellContentClick", Link)))
+            End Sub)
+        Assert.Equal({"9401 1"}, Rows("Select CustomerID, OpStatus From S_CustomerDenyToPromotion Where CustomerID = 9401"))
     End Sub
 End Class
