@@ -13,7 +13,7 @@ Public Class ZenriRiaJobsTests
                                    " Delete From Fact Where DetailCode1 = 9401 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 = 9401" &
                                    " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where DetailCode = 9401) Delete From GoodRecDlvH Where DetailCode = 9401" &
-                                   " Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " Delete From S_ProhibitGoodRet Where GoodCode In (N'Z9401', N'Z9402') Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 94) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (94, N'مشتريان پخش', 2)" &
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
@@ -312,4 +312,42 @@ Public Class ZenriRiaJobsTests
             End Sub)
         Assert.Equal({"9401 1"}, Rows("Select CustomerID, OpStatus From S_CustomerDenyToPromotion Where CustomerID = 9401"))
     End Sub
+
+    ' مدیریت ممنوعیت برگشت کالا, new: Z9401 may not be taken back from centre 1; a return of it from 9401's invoice is refused at saving, with nothing saved.
+    <Fact>
+    Public Sub ReturnOfABannedGoodIsRefused()
+        Parties()
+        Invoiced()
+        Screen(Of FrmProhibitGoodRetHeader)("مدیریت ممنوعیت برگشت کالا",
+            Sub(H)
+                Dialogs.Answering(Of FrmProhibitGoodRetEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(D)
+                        Boxes(D).Single.SelectedValue = 3
+                        Pick(Btn(D, "انتخاب مشمولین"), "1")
+                        Pick(Btn(D, "انتخاب کالا"), "Z9401")
+                        Btn(D, "ثبت").PerformClick()
+                    End Sub)
+            End Sub)
+        Dim Msgs As List(Of String) = Nothing
+        Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
+                        CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
+                        Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
+                        G.GetRow(Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")).Cells("RetQty").Value = 1
+                        Dialogs.Answering(Sub() Click(E, "btnCheck"))
+                        Msgs = Dialogs.Answering(Sub() Click(E, "btnOk"))
+                        E.Close()
+                    End Sub)
+            End Sub)
+        Assert.Equal({"کالای ممنوع برای مرجوعی موجود می باشد لطفا کالاهای ممنوع مشاهده و از لیست مرجوعی ها حدف گردد. "}, Msgs)
+        Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401"))
+    End Sub
+
+    ' The combo boxes on a form built in code (the return-ban entry keeps its own in its base class).
+    Private Shared Function Boxes(ByVal C As Control) As IEnumerable(Of ComboBox)
+        Return If(TypeOf C Is ComboBox, {CType(C, ComboBox)}, C.Controls.Cast(Of Control).SelectMany(Function(X) Boxes(X)))
+    End Function
 End Class
