@@ -202,7 +202,7 @@ Public Module Tools
 #End Region
 
 #Region "Grids (C1 classic flex grid, late bound)"
-    ' Fills the grid from the view (or from the SQL itself when TableNameFlag is False; a SELECT given as the view is read as one), by column names.
+    ' Fills the grid from the view (or from the SQL itself when TableNameFlag is False), by column names.
     Public Function ReportFGOLE(ByVal viewName As String, ByVal VSList As Object, Optional ByVal Cluase As String = "", Optional ByVal Append As Boolean = False,
                                 Optional ByVal TableNameFlag As Boolean = True, Optional ByVal UseSecondCnn As Boolean = False, Optional ByVal pTimeOut As Integer = -1,
                                 Optional ByVal ErrLevel As Integer = 1, Optional ByVal Owntrans As IDbTransaction = Nothing, Optional ByVal OrderClause As String = "") As Boolean
