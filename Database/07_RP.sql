@@ -403,3 +403,24 @@ CREATE VIEW R_vwBanksDetCode
 AS
 SELECT DetailAccCode, DetailAccDesc FROM A_DetailAccIdent WHERE DetailClass = 26
 GO
+-- The references of cheques (frmDevRef): each cheque row (a cheque device, DevType 1) with its last status, its branch (InvCode, the branch's
+-- detail code as the voucher keeps it), its customer and invoice, and the receipts entered after it on the same invoice of the same customer
+-- (the equivalent receipts: IdRPR, its cheque or receipt number, device and amount); RemPrice is the row's amount less all its equivalent receipts.
+CREATE FUNCTION dbo.R_fnLastStatusRemain ()
+RETURNS TABLE
+AS
+RETURN (
+SELECT C.idRP, C.FinancYear, C.DevID, D.DevName, C.ReceiveNo, C.ReceiveDate, C.CheqNo, C.strCheqDate AS StrCheqDate, I.RowPrice AS Price, C.Branch AS InvCode,
+    C.lastStatus, S.StatusName, I.DetailCode1, DA.DetailAccDesc AS DetailAccDesc1, I.BaseYear, I.BaseNo, F.FactPrice,
+    E.idRP AS IdRPR, E.RowPrice AS VosolPrice, ISNULL(ER.CheqNo, ER.ReceiveNo) AS CheqNoR, ER.strCheqDate AS StrCheqDateR, ED.DevName AS DevNameR,
+    I.RowPrice - ISNULL((SELECT SUM(X.RowPrice) FROM RecPayItem X WHERE X.idRP > C.idRP AND X.RPCode = 1 AND X.DetailCode1 = I.DetailCode1
+        AND X.BaseYear = I.BaseYear AND X.BaseNo = I.BaseNo AND ISNULL(X.BaseTypeNo, 0) = ISNULL(I.BaseTypeNo, 0)), 0) AS RemPrice
+FROM RecPay C INNER JOIN R_Device D ON D.DevID = C.DevID INNER JOIN RecPayItem I ON I.idRP = C.idRP
+    LEFT JOIN R_StatusType S ON S.DevID = C.DevID AND S.StatusCode = C.lastStatus LEFT JOIN A_DetailAccIdent DA ON DA.DetailAccCode = I.DetailCode1
+    LEFT JOIN Fact F ON F.TypeNo = I.BaseTypeNo AND F.FinancYear = I.BaseYear AND F.FactNo = I.BaseNo
+    LEFT JOIN RecPayItem E ON E.idRP > C.idRP AND E.RPCode = 1 AND E.DetailCode1 = I.DetailCode1 AND E.BaseYear = I.BaseYear AND E.BaseNo = I.BaseNo
+        AND ISNULL(E.BaseTypeNo, 0) = ISNULL(I.BaseTypeNo, 0)
+    LEFT JOIN RecPay ER ON ER.idRP = E.idRP LEFT JOIN R_Device ED ON ED.DevID = ER.DevID
+WHERE D.DevType = 1
+)
+GO
