@@ -447,3 +447,12 @@ UPDATE A_FinancYearInf SET EndDocNo = @ENo WHERE FinancYear = @FinancYear
 UPDATE A_FinancYearInf SET StartDocNo = @SNo WHERE FinancYear = @Next
 SELECT @ENo AS EndDocNo, @SNo AS StartDocNo
 GO
+-- A voucher line keeps the total account of its subsidiary (the voucher entry's grid saves the subsidiary only; the balances by
+-- total account, frmOverView, read A_AccDocItems.TotalAccCode).
+CREATE TRIGGER A_trAccDocItemsTotalAcc ON A_AccDocItems AFTER INSERT
+AS
+BEGIN
+    UPDATE A_AccDocItems SET TotalAccCode = (SELECT A.TotalAccCode FROM A_AstAccIdent A WHERE A.AstAccCode = A_AccDocItems.AstAccCode)
+    WHERE TotalAccCode IS NULL AND idRow IN (SELECT idRow FROM inserted)
+END
+GO

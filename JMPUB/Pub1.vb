@@ -421,11 +421,13 @@ Public Module Pub1
         enmDetailSearch = 3
         enmGood = 4
         enmGoodCode = 4
-        enmIS_AstAccCode = 2
+        ' frmOverView's kinds are the ones its caller (frmDocumentRecodring) sets: a total account's subsidiaries (InqKol), a subsidiary's
+        ' detail accounts (InqAst), a detail account's (DtlAcc), a cost center's (CostCode) and a third detail's (enmBankCode) subsidiaries.
+        enmIS_AstAccCode = 1
         enmIS_DetailAccCode = 3
-        enmIS_SubAccCode1 = 114
-        enmIS_SubAccCode3 = 115
-        enmIS_SubAccCode4 = 116
+        enmIS_SubAccCode1 = 2
+        enmIS_SubAccCode3 = 11
+        enmIS_SubAccCode4 = 113
         enmPcode = 10
         enmPerson = 10
         enmProdCode = 117

@@ -55,4 +55,56 @@ Public Class RPJobs2Tests
             Assert.Equal({"اطلاعات موجود نیست !!"}, Dialogs.Answering(Sub() F.CmdRet.PerformClick()))
         End Sub)
     End Sub
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
+    End Sub
+
+    ' The balances of an account up to today (frmOverView) as the voucher entry's account labels open them on the line in hand:
+    ' the total account's subsidiaries, and the subsidiaries booked on the line's cost center, with their sums.
+    <Fact>
+    Public Sub VoucherLinesAccountLabelsOpenTheirBalances()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_AccDocItems Where AstAccCode In (11193, 11194) Delete From A_AstAccIdent Where AstAccCode In (11193, 11194) Delete From A_DetailAccIdent Where DetailAccCode = 9702 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9702, N'شعبه آزمون مانده', 1) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11193, N'تنخواه مانده آزمون', 111, 1, 0, 1) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11194, N'صندوق مانده آزمون', 111, 1, 0, 1) " &
+                        "Delete From A_AstDetAllow Where AstAccCode In (11193, 11194) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11193, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11194, 1, 1)")
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = "صدور سند")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim F = CType(M.MdiChildren.Single, RP.frmDocumentRecodring)
+                       F.TempDocNo.Text = "جديد"
+                       Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
+                       F.DocDesc.Text = "جابجايي صندوق"
+                       For Each C In {Tuple.Create(1, 1, "11193"), Tuple.Create(1, 3, "9702"), Tuple.Create(1, 6, "انتقال به تنخواه"), Tuple.Create(1, 7, "180000"),
+                                      Tuple.Create(2, 1, "11194"), Tuple.Create(2, 3, "9702"), Tuple.Create(2, 6, "از صندوق"), Tuple.Create(2, 8, "180000")}
+                           Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+                       Next
+                       Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+                       F.fgList.Select(1, 1)
+                       Dim Seen = Function(L As C1.Win.C1Input.C1DropDownControl) As String
+                                      Dim Rows As New List(Of String)
+                                      Rows.AddRange(Dialogs.Answering(Of RP.frmOverView)(Sub() L.Controls.OfType(Of Button).Single.PerformClick(),
+                                          Sub(O)
+                                              For R = 1 To O.Fglist.Rows - 1
+                                                  If O.Fglist.TextMatrix(R, O.Fglist.ColIndex("Code")) Like "1119[34]" Then Rows.Add(O.Fglist.TextMatrix(R, O.Fglist.ColIndex("Code")) & ":" & O.Fglist.TextMatrix(R, O.Fglist.ColIndex("Bed")) & ":" & O.Fglist.TextMatrix(R, O.Fglist.ColIndex("Bes")))
+                                              Next
+                                              O.Close()
+                                          End Sub))
+                                      Return String.Join(" ", Rows)
+                                  End Function
+                       Assert.Equal("11193:180000:0 11194:0:180000", Seen(F.LblCost))
+                       Assert.Equal("11193:180000:0 11194:0:180000", Seen(F.LblKol))
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
 End Class

@@ -226,7 +226,8 @@ ErrorHandler:
 
         ' A Type not handled above leaves querys empty.
         If querys.Trim <> "" Then
-            If Not ReportFGOLE(querys, Fglist) Then
+            ' querys is a whole statement, not a view name: it is run as it stands (TableNameFlag False).
+            If Not ReportFGOLE(querys, Fglist, , , False) Then
                 MsgBox("اطلاعات موجود نیست")
             End If
         Else
