@@ -424,3 +424,42 @@ FROM RecPay C INNER JOIN R_Device D ON D.DevID = C.DevID INNER JOIN RecPayItem I
 WHERE D.DevType = 1
 )
 GO
+-- The draft manager's grid (frmPreDocsManager): the user's draft lines by draft number, with the account names.
+CREATE VIEW A_VwpreAccDocItemsMain
+AS
+SELECT V.idRow, V.preUserCode, ISNULL(V.PTempDocNo, 0) AS PTempDocNo, V.FinancYear, V.TempDocNo, V.DocDate, V.DocDesc, V.AstAccCode, V.AstAccDesc, V.DetailAccCode, V.DetailAccDesc,
+    V.DetailAccCode2, V.DetailAccDesc2, V.DetailAccCode3, V.ArticleDesc, V.DebtPrice, V.CredPrice, V.Amount, V.TotalAccDesc
+FROM A_vwpreAccDocItems V
+GO
+-- Drafts from vouchers (frmPreDocsManager): the vouchers of @FinancYear by date (@ByNo 0, @FDate..@TDate) or by temporary number (@ByNo 1, @FNo..@TNo)
+-- become draft lines of @UserCode; @EachDoc 1 keeps each voucher's temporary number as its draft number, 0 puts them all in one new draft;
+-- @Merge 1 sums the lines of a draft that have the same accounts into one.
+CREATE PROCEDURE A_SpImportDocToPredoc @FDate int, @TDate int, @FNo int, @TNo int, @FinancYear nvarchar(4), @ByNo smallint, @UserCode int, @EachDoc smallint, @Merge smallint
+AS
+DECLARE @New int
+SELECT @New = ISNULL(MAX(PTempDocNo), 0) + 1 FROM A_preAccDocItems WHERE preUserCode = @UserCode
+INSERT INTO A_preAccDocItems (preUserCode, PTempDocNo, DocDesc, DocDate, FinancYear, TempDocNo, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount)
+SELECT @UserCode, CASE WHEN @EachDoc = 1 THEN V.TempDocNo ELSE @New END, MIN(V.DocDesc), MIN(V.DocDate), V.FinancYear, CASE WHEN @Merge = 1 THEN MIN(V.TempDocNo) ELSE V.TempDocNo END,
+    V.AstAccCode, V.DetailAccCode, V.DetailAccCode2, V.DetailAccCode3, MIN(V.ArticleDesc), SUM(V.DebtPrice), SUM(V.CredPrice), SUM(V.Amount)
+FROM A_vwAccDocuments V
+WHERE V.FinancYear = @FinancYear AND ((@ByNo = 0 AND V.DocDate BETWEEN @FDate AND @TDate) OR (@ByNo = 1 AND V.TempDocNo BETWEEN @FNo AND @TNo))
+GROUP BY V.FinancYear, CASE WHEN @EachDoc = 1 THEN V.TempDocNo ELSE @New END, CASE WHEN @Merge = 1 THEN 0 ELSE V.idRow END, CASE WHEN @Merge = 1 THEN 0 ELSE V.TempDocNo END,
+    V.AstAccCode, V.DetailAccCode, V.DetailAccCode2, V.DetailAccCode3
+GO
+-- Drafts to vouchers (frmPreDocsManager): each draft of @UserCode becomes a new temporary voucher of its year with its lines, and leaves the drafts.
+CREATE PROCEDURE A_SpExportPredocToDoc @UserCode int
+AS
+DECLARE @P int, @Year nvarchar(4), @No int, @Date int
+WHILE EXISTS (SELECT 1 FROM A_preAccDocItems WHERE preUserCode = @UserCode)
+BEGIN
+    SELECT @P = MIN(ISNULL(PTempDocNo, 0)) FROM A_preAccDocItems WHERE preUserCode = @UserCode
+    SELECT @Year = MIN(FinancYear), @Date = MIN(DocDate) FROM A_preAccDocItems WHERE preUserCode = @UserCode AND ISNULL(PTempDocNo, 0) = @P
+    SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @Year
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, UserCode)
+    SELECT @Year, @No, MIN(DocDesc), @Date, dbo.NtoD(@Date), 0, @UserCode FROM A_preAccDocItems WHERE preUserCode = @UserCode AND ISNULL(PTempDocNo, 0) = @P
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount)
+    SELECT @Year, @No, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount
+    FROM A_preAccDocItems WHERE preUserCode = @UserCode AND ISNULL(PTempDocNo, 0) = @P ORDER BY idRow
+    DELETE FROM A_preAccDocItems WHERE preUserCode = @UserCode AND ISNULL(PTempDocNo, 0) = @P
+END
+GO

@@ -107,4 +107,63 @@ Public Class RPJobs2Tests
                    End Try
                End Sub)
     End Sub
+    ' The draft manager as the voucher entry's toolbar opens it: a voucher taken into drafts by its number (a reversed range is refused),
+    ' listed under its draft number, then turned back into a new temporary voucher with the same lines.
+    <Fact>
+    Public Sub VoucherTakenIntoDraftsAndTurnedIntoANewVoucher()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode & " Delete From A_AstAccIdent Where AstAccCode In (11195, 11196) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11195, N'تنخواه پيش نويس آزمون', 111, 1, 0, 1) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11196, N'صندوق پيش نويس آزمون', 111, 1, 0, 1) " &
+                        "Delete From A_AstDetAllow Where AstAccCode In (11195, 11196) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11195, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11196, 1, 1)")
+        Dim No = 0, Listed = "", NewNo = 0
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = "صدور سند")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim F = CType(M.MdiChildren.Single, RP.frmDocumentRecodring)
+                       F.TempDocNo.Text = "جديد"
+                       Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
+                       F.DocDesc.Text = "سند براي پيش نويس"
+                       For Each C In {Tuple.Create(1, 1, "11195"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "شارژ"), Tuple.Create(1, 7, "70000"),
+                                      Tuple.Create(2, 1, "11196"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "برداشت"), Tuple.Create(2, 8, "70000")}
+                           Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+                       Next
+                       Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+                       No = CInt(F.TempDocNo.Text)
+                       Assert.Empty(Dialogs.Answering(Sub() F.TlbPreDocMan.PerformClick()))
+                       Dim D = Application.OpenForms.OfType(Of RP.frmPreDocsManager).Single
+                       Try
+                           D.optDocNo.Checked = True
+                           D.txtFinancYear.Text = "1405"
+                           D.txtDocFrom.Text = CStr(No + 1) : D.txtDocTo.Text = CStr(No)
+                           Assert.Equal({"شماره اسناد چک گردد"}, Dialogs.Answering(Sub() D.CmdDocAll.PerformClick()))
+                           D.txtDocFrom.Text = CStr(No)
+                           D.ChkDocNo.Checked = True
+                           Assert.Equal({"پیش نویس اسناد مالی در بازه مورد نظر انجام پذیرفت"}, Dialogs.Answering(Sub() D.CmdDocAll.PerformClick()))
+                           Dim G = CType(Members.Field(D, "_viewGrid"), RP.FlexGroupControl).Grid
+                           Dim Lines As New List(Of String)
+                           For R = G.Rows.Fixed To G.Rows.Count - 1
+                               If Not G.Rows(R).IsNode Then Lines.Add(G(R, "PTempDocNo") & ":" & G(R, "AstAccCode") & ":" & G(R, "DebtPrice") & ":" & G(R, "CredPrice"))
+                           Next
+                           Listed = String.Join(" ", Lines)
+                           Dim Before = CInt(TestDb.Scalar("Select Max(TempDocNo) From A_AccDocuments Where FinancYear = N'1405'"))
+                           Dialogs.Answering(Sub() D.CmdDocIns.PerformClick())
+                           NewNo = CInt(TestDb.Scalar("Select Max(TempDocNo) From A_AccDocuments Where FinancYear = N'1405'"))
+                           Assert.Equal(Before + 1, NewNo)
+                       Finally
+                           D.Close()
+                       End Try
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal(No & ":11195:70000:0 " & No & ":11196:0:70000", Listed)
+        Assert.Equal("11195:1001:70000:0 11196:1001:0:70000", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & NewNo & " Order By DebtPrice Desc").Rows.Cast(Of DataRow).
+                                                                                 Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode)))
+    End Sub
 End Class
