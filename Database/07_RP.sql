@@ -463,3 +463,19 @@ BEGIN
     DELETE FROM A_preAccDocItems WHERE preUserCode = @UserCode AND ISNULL(PTempDocNo, 0) = @P
 END
 GO
+-- The clearing disk (frmCreateClearDisk): the banks by their clearing codes (18 Tejarat is the duty bank whose disk the screen writes; R_ClearBank,
+-- 11_ZenriRia.sql, gives each bank's code at it).
+SET IDENTITY_INSERT RecBank ON
+INSERT INTO RecBank (BankCode, BankName) VALUES (12, N'بانك ملت')
+INSERT INTO RecBank (BankCode, BankName) VALUES (15, N'بانك سپه')
+INSERT INTO RecBank (BankCode, BankName) VALUES (17, N'بانك ملي')
+INSERT INTO RecBank (BankCode, BankName) VALUES (18, N'بانك تجارت')
+INSERT INTO RecBank (BankCode, BankName) VALUES (19, N'بانك صادرات')
+SET IDENTITY_INSERT RecBank OFF
+GO
+-- The bank names the clearing disk's bank list gives, separated by @Delimiter.
+CREATE FUNCTION dbo.fnSplitStringToStringDataTable (@List nvarchar(max), @Delimiter nvarchar(5))
+RETURNS TABLE
+AS
+RETURN (SELECT Part FROM dbo.fnSplitString(@List, @Delimiter))
+GO

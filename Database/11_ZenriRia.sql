@@ -44,6 +44,10 @@ CREATE TABLE R_BankAccount (
     BranchCode nvarchar(6) NULL
 )
 GO
+-- The clearing code each cheque bank (RecBank, 07_RP.sql) takes at the Tejarat duty bank (18), for the clearing disk; in the order of the key
+-- (BankName), as SQL Server reads them: the disk takes the first row's code, the duty bank's own, as the receiving bank's.
+INSERT INTO R_ClearBank (Code, BankName, ReckBank_FK) SELECT RIGHT(N'0' + CAST(BankCode AS nvarchar(2)), 2), BankName, 18 FROM RecBank ORDER BY BankName
+GO
 CREATE TABLE S_PromotionPermisionPGroup (
     PGroupID int NOT NULL PRIMARY KEY,
     PGroupName nvarchar(100) NOT NULL,

@@ -166,4 +166,45 @@ Public Class RPJobs2Tests
                                                                                  Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode)))
     End Sub
+    ' Answers the save-file dialog (Mono draws it as a form) with a path in place of the name the screen offers.
+    Private Shared Sub SavedAs(ByVal Path As String, ByVal F As Form)
+        All(F).OfType(Of ComboBox).First(Function(C) C.Text = "Cftb").Text = Path
+        All(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = "Save").PerformClick()
+    End Sub
+
+    Private Shared Function All(ByVal C As Control) As IEnumerable(Of Control)
+        Return {C}.Concat(C.Controls.Cast(Of Control).SelectMany(Function(X) All(X)))
+    End Function
+
+    ' The clearing disk of the Tejarat duty bank: the company's account is found by its detail code (without it, loading is refused),
+    ' the received cheque in hand on another bank is listed with that bank's clearing code, ticked, given its branch code and written to the file.
+    <Fact>
+    Public Sub ClearingDiskOfAReceivedChequeIsWrittenForTheDutyBank()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From RecPay Where CheqNo = 970301 Delete From R_BankAccount Where DetailAccCode = 9703 Delete From A_DetailAccIdent Where DetailAccCode = 9703 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9703, N'بانك تجارت جاري شركت', 26) " &
+                        "Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9703, N'0123456789', N'123456') " &
+                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate, BankName, Account, RPPerson, StatusDate, StrStatusDate, lastStatus) " &
+                        "Values (N'1405', 1, 9703, 1, 20100, N'1405/01/11', 2500000, 970301, N'1405/10/15', N'بانك ملي', N'9988', N'مشتري نقدي', 20100, N'1405/01/11', 1)")
+        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i19-clear.dat")
+        IO.File.Delete(Path)
+        FromRibbon("ساخت دیسک کلر", Sub(F)
+            Dim Duty = CType(Members.Field(F, "cmbDutyBank"), DevExpress.XtraEditors.ComboBoxEdit)
+            Duty.SelectedIndex = Enumerable.Range(0, Duty.Properties.Items.Count).Single(Function(I) Duty.Properties.Items(I).ToString() = "بانك تجارت")
+            Assert.Equal({"مقدار کد شعبه عهده نباید خالی باشد"}, Dialogs.Answering(Sub() CType(Members.Field(F, "btnLoad"), DevExpress.XtraEditors.SimpleButton).PerformClick()))
+            Dim Detail = CType(Members.Field(F, "txtDetailCode"), Control)
+            Detail.Text = "9703"
+            Members.Invoke(F, "txtDetailCode_KeyDown", Detail, New KeyEventArgs(Keys.Return))
+            Assert.Equal("123456", CType(Members.Field(F, "txtReciverBranchCode"), Control).Text)
+            Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(F, "btnLoad"), DevExpress.XtraEditors.SimpleButton).PerformClick()))
+            Dim V = CType(Members.Field(F, "gridViewCheq"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim R = Enumerable.Range(0, V.RowCount).Single(Function(I) Convert.ToString(V.GetRowCellValue(I, "CheqNo")) = "970301")
+            Assert.Equal("17", Convert.ToString(V.GetRowCellValue(R, "BankCode")))
+            V.SetRowCellValue(R, "SelectedRow", True)
+            V.SetRowCellValue(R, "EconomicCode", "4521")
+            Dim Save = CType(Members.Field(F, "btnSave"), DevExpress.XtraEditors.SimpleButton)
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() Save.PerformClick(), Sub(D) If All(D).OfType(Of ComboBox).Any(Function(C) C.Text = "Cftb") Then SavedAs(Path, D)))
+        End Sub)
+        Assert.Equal({"1234560123456789970301170000452118000000250000005101500000099 88".Replace(" ", "")}, IO.File.ReadAllLines(Path))
+    End Sub
 End Class

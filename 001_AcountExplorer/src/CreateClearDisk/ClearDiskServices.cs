@@ -41,7 +41,8 @@ namespace Tozi_Kala_Pakhsh_
         public const string QueryDutyBank = "SELECT BankCode, BankName FROM dbo.RecBank ORDER BY BankCode";
         public const string QueryBanks = "SELECT Code, BankName, ReckBank_FK FROM dbo.R_ClearBank WHERE ReckBank_FK = @ProviderBankCode";
         public const string QueryLoadDetail = "SELECT D.DetailAccDesc AS DetailDesc, B.AccountNo AS ReciverAccountNo, B.BranchCode AS ReciverBranchCode FROM dbo.A_DetailAccIdent D LEFT OUTER JOIN dbo.R_BankAccount B ON D.DetailAccCode = B.DetailAccCode WHERE CAST(D.DetailAccCode AS varchar(20)) = '@DetailCode'";
-        public const string QueryLoadCheq = "SELECT RP.EconomicCode, RP.Account, RP.CheqNo, CB.Code AS BankCode, RP.BankName, RP.Price AS price, RP.StrCheqDate, RP.Manager, dbo.NtoD(RP.StatusDate) AS strStatusDate, RP.ReceiveNo, RP.FinancYear FROM dbo.RecPay RP INNER JOIN dbo.R_ClearBank CB ON RP.BankName = CB.BankName WHERE RP.RPCode = 1 AND RP.DevID = 2 AND RP.lastStatus = 1 AND CB.ReckBank_FK = @ProviderBankCode";
+        // Received cheques (a cheque device of receipts) still in their first status; the cheque's branch code (EconomicCode) is typed in the grid, the account owner is the payer.
+        public const string QueryLoadCheq = "SELECT CAST(N'' AS nvarchar(8)) AS EconomicCode, RP.Account, RP.CheqNo, CB.Code AS BankCode, RP.BankName, RP.Price AS price, RP.StrCheqDate, RP.RPPerson AS Manager, dbo.NtoD(RP.StatusDate) AS strStatusDate, RP.ReceiveNo, RP.FinancYear FROM dbo.RecPay RP INNER JOIN dbo.R_Device D ON D.DevID = RP.DevID INNER JOIN dbo.R_ClearBank CB ON RP.BankName = CB.BankName WHERE RP.RPCode = 1 AND D.DevType = 1 AND RP.lastStatus = 1 AND CB.ReckBank_FK = @ProviderBankCode";
     }
 
     public static class Generals
