@@ -9,9 +9,11 @@ CREATE TABLE G_Base (
 GO
 IF OBJECT_ID('GoodGroup') IS NULL
 CREATE TABLE GoodGroup (
-    GID int NOT NULL PRIMARY KEY,
+    GID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     GName nvarchar(200) NOT NULL,
-    Capacity float NULL
+    Capacity float NULL,
+    -- 013 frmGrpGoodTree/frmGoodGrpEdit: the group's code, its goods' category type, active and holding flags, logo
+    GCode int NULL, CatType smallint NULL, AState bit NULL, IsHolding bit NULL, Logo nvarchar(200) NULL
 )
 GO
 IF OBJECT_ID('GoodPicture') IS NULL
@@ -30,8 +32,9 @@ END
 GO
 CREATE VIEW GoodV
 AS
-SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode
-FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode,
+    gg.GCode, g.BatchFlag, g.BatchLife, g.LatinCountUnit, g.LatinCountUnit2, g.SourceID, g.StandardFee, g.MinStock, g.MinStock2, d.DetailAccDesc
+FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID LEFT JOIN A_DetailAccIdent d ON d.DetailAccCode = g.DetailCode
 GO
 -- The parts of a delimited list, one row each.
 CREATE FUNCTION fnSplitString (@List nvarchar(max), @Delimiter nvarchar(5))

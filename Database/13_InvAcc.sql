@@ -294,3 +294,14 @@ CREATE TABLE I_RDTypeInvAllow (
     PRIMARY KEY (InvCode, RDType, RecDlvType)
 )
 GO
+-- A good's picture as frmGood, 013 frmGoodInOut and 005 frmBatch read it (PicData).
+IF COL_LENGTH('GoodPicture', 'PicData') IS NULL ALTER TABLE GoodPicture ADD PicData varbinary(max) NULL
+GO
+-- Stores a good's picture (frmGood): a new row when UpdateFlag is 0, else the good's row is rewritten.
+CREATE PROCEDURE SaveImageGood @GoodCode varchar(20), @Photo image, @UpdateFlag bit
+AS
+IF @UpdateFlag = 0
+    INSERT INTO GoodPicture (GoodCode, PicData) VALUES (@GoodCode, @Photo)
+ELSE
+    UPDATE GoodPicture SET PicData = @Photo WHERE GoodCode = @GoodCode
+GO

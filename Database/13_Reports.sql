@@ -245,7 +245,13 @@ CREATE TABLE GoodCategory (CatCode int NOT NULL PRIMARY KEY, CatName nvarchar(20
     CatclassCode smallint NULL, Ordering smallint NOT NULL DEFAULT 3,
     SpecDesc1 bit NOT NULL DEFAULT 0, SpecDesc2 bit NOT NULL DEFAULT 0, SpecDesc3 bit NOT NULL DEFAULT 0, SpecDesc4 bit NOT NULL DEFAULT 0, SpecDesc5 bit NOT NULL DEFAULT 0,
     SpecDesc6 bit NOT NULL DEFAULT 0, SpecDesc7 bit NOT NULL DEFAULT 0, SpecDesc8 bit NOT NULL DEFAULT 0, SpecDesc9 bit NOT NULL DEFAULT 0, SpecDesc10 bit NOT NULL DEFAULT 0,
-    SpecDesc11 bit NOT NULL DEFAULT 0, SpecDesc12 bit NOT NULL DEFAULT 0, SpecDesc13 bit NOT NULL DEFAULT 0, SpecDesc14 bit NOT NULL DEFAULT 0, SpecDesc15 bit NOT NULL DEFAULT 0)
+    SpecDesc11 bit NOT NULL DEFAULT 0, SpecDesc12 bit NOT NULL DEFAULT 0, SpecDesc13 bit NOT NULL DEFAULT 0, SpecDesc14 bit NOT NULL DEFAULT 0, SpecDesc15 bit NOT NULL DEFAULT 0,
+    -- frmGood: whether the category's goods show the feature page, the captions of its feature lists (Null: hidden), of the extra date and texts
+    SpecFlag bit NULL, SpecD1 nvarchar(50) NULL, SpecD2 nvarchar(50) NULL, SpecD3 nvarchar(50) NULL, SpecD4 nvarchar(50) NULL, SpecD5 nvarchar(50) NULL,
+    SpecD6 nvarchar(50) NULL, SpecD7 nvarchar(50) NULL, SpecD8 nvarchar(50) NULL, SpecD9 nvarchar(50) NULL, SpecD10 nvarchar(50) NULL,
+    SpecD11 nvarchar(50) NULL, SpecD12 nvarchar(50) NULL, SpecD13 nvarchar(50) NULL, SpecD14 nvarchar(50) NULL, SpecD15 nvarchar(50) NULL,
+    OtherD1C nvarchar(50) NULL, OtherT1C nvarchar(50) NULL, OtherT2C nvarchar(50) NULL, OtherT3C nvarchar(50) NULL, OtherT4C nvarchar(50) NULL,
+    OtherT5C nvarchar(50) NULL, OtherT6C nvarchar(50) NULL, OtherT7C nvarchar(50) NULL, OtherT8C nvarchar(50) NULL)
 GO
 -- Activity/cost-center detail accounts for search code 11 (the search reads its query into a varchar(100)).
 CREATE VIEW A_vwDetailCostCenter

@@ -110,4 +110,25 @@ Public Class InvAccJobsTests
             SQLLib.ExecuteX("Delete From GoodRDType Where RDType = 1 And RecDlvType = 193")
         End Try
     End Sub
+
+    ' A new good typed on the goods screen is saved in its category; a good without a name is refused.
+    <Fact>
+    Public Sub NewGoodIsSavedInItsCategoryAndAGoodWithoutNameIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'9131'")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9131'")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            Assert.Equal("1", G.CatCode.Text)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = "9131"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G._dcmCountunit_1.Text = "عدد"
+            Assert.Contains(".شرح كالا را وارد كنيد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From Good Where GoodCode = N'9131'")))
+            G.GoodName.Text = "پيچ 8"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal("پيچ 8|1|عدد", String.Join("|", SQLLib.SelectX("Select GoodName, CatCode, CountUnit From Good Where GoodCode = N'9131'").Rows(0).ItemArray))
+        End Sub)
+    End Sub
 End Class
