@@ -131,4 +131,47 @@ Public Class InvAccJobsTests
             Assert.Equal("پيچ 8|1|عدد", String.Join("|", SQLLib.SelectX("Select GoodName, CatCode, CountUnit From Good Where GoodCode = N'9131'").Rows(0).ItemArray))
         End Sub)
     End Sub
+
+    ' A new category typed in the categories grid is saved with its account; a category without a name and an unknown account are refused.
+    <Fact>
+    Public Sub NewCategoryIsSavedWithItsAccountAndOneWithoutNameOrWithAnUnknownAccountIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodCategory Where CatCode = 93")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory)
+            Dim G = C.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
+            Dim R = G.Rows - 1
+            Typed(G, R, 1, "93")
+            Typed(G, R, 3, "11101")
+            Assert.Contains("نام طبقه را صحيح وارد كنيد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+            Typed(G, R, 2, "قطعات يدكي")
+            Typed(G, R, 3, "99999")
+            Assert.Contains("كد معين معتبر نيست", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodCategory Where CatCode = 93")))
+            Typed(G, R, 3, "11101")
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+            Assert.Equal("قطعات يدكي|11101", String.Join("|", SQLLib.SelectX("Select CatName, AstCode From GoodCategory Where CatCode = 93").Rows(0).ItemArray))
+        End Sub)
+    End Sub
+
+    ' A new warehouse typed on the warehouses screen is saved; one without a name is refused.
+    <Fact>
+    Public Sub NewWarehouseIsSavedAndOneWithoutNameIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From Inventory Where InvCode = 93")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي شعبه /انبار", Sub(F)
+            Dim W = CType(F, frmInv)
+            Assert.Empty(Dialogs.Answering(Sub() W.cmdIns.PerformClick()))
+            W.InvCode.Text = "93"
+            W.DetailCode.Text = "1001"
+            W.txtSharePer.Text = "0"
+            W.CmbInvClass.SelectedIndex = 0
+            Assert.Contains(".نام انبار را وارد كنيد", Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+            W.InvName.Text = "انبار قطعات"
+            Assert.Empty(Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+            Assert.Equal("انبار قطعات|1001|1|1", String.Join("|", SQLLib.SelectX("Select InvName, DetailCode, InvType, invClass From Inventory Where InvCode = 93").Rows(0).ItemArray))
+        End Sub)
+        SQLLib.ExecuteX("Delete From Inventory Where InvCode = 93")
+    End Sub
 End Class
