@@ -305,3 +305,29 @@ IF @UpdateFlag = 0
 ELSE
     UPDATE GoodPicture SET PicData = @Photo WHERE GoodCode = @GoodCode
 GO
+-- Renames a good's code in the goods and in the inventory rows that carry it (frmGoodCodeChange); refused when the old code is
+-- unknown or the new one is taken.
+CREATE PROCEDURE Z_ChangeGoodCode @OldGoodCode nvarchar(30), @NewGoodCode nvarchar(30)
+AS
+IF NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = @OldGoodCode)
+BEGIN
+    RAISERROR (N'كد كالاي قديم تعريف نشده است', 16, 1)
+    RETURN
+END
+IF EXISTS (SELECT 1 FROM Good WHERE GoodCode = @NewGoodCode)
+BEGIN
+    RAISERROR (N'كد كالاي جديد قبلا تعريف شده است', 16, 1)
+    RETURN
+END
+UPDATE Good SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodCompInfo SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodPicture SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodRecDlv SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodStock SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE G_GoodBatch SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodSubs SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodSubs SET SubsGoodCode = @NewGoodCode WHERE SubsGoodCode = @OldGoodCode
+UPDATE GoodRDBase SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE I_InvVerify SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE FactItem1 SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+GO

@@ -213,4 +213,37 @@ Public Class InvAccJobsTests
             Assert.Equal("پيمانكار ساختمان|93", String.Join("|", SQLLib.SelectX("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 93001").Rows(0).ItemArray))
         End Sub)
     End Sub
+
+    ' Runs an action answering its message boxes and the error list (Errdlg) it shows; returns their texts.
+    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+        Dim Errs As New List(Of String)
+        Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
+                                                       For Each L As ListBox In F.Controls.Find("lstErrors", True)
+                                                           Errs.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                       Next
+                                                       F.Close()
+                                                   End Sub)
+        Return Boxes.Concat(Errs).ToList()
+    End Function
+
+    ' A good's code changed on the code-change screen is changed in its stock rows too; a new code already in use is refused.
+    <Fact>
+    Public Sub GoodCodeChangeRenamesTheGoodAndItsStockAndRefusesACodeInUse()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodStock Where GoodCode In (N'9132', N'9133')")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9132', N'9133')")
+        SQLLib.ExecuteX("Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'9132', N'مهره 8', 1, N'عدد')")
+        SQLLib.ExecuteX("Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchYear, Stock) Values (N'1405', 1, N'9132', N'1405', 12)")
+        MainTests.FromRibbon("حسابداري انبار", "تغيير كد كالا", Sub(F)
+            Dim C = CType(F, frmGoodCodeChange)
+            C.OldGoodCode.Text = "9132"
+            C.txtNewGoodCode.Text = "1001"
+            Assert.Contains("كد كالاي جديد قبلا تعريف شده است", String.Join(" ", Shown(Sub() C.Command1.PerformClick())))
+            C.txtNewGoodCode.Text = "9133"
+            Assert.Contains("اتمام جايگزيني", Shown(Sub() C.Command1.PerformClick()))
+        End Sub)
+        Assert.Equal("مهره 8", CStr(TestDb.Scalar("Select GoodName From Good Where GoodCode = N'9133'")))
+        Assert.Equal(12, CDbl(TestDb.Scalar("Select Stock From GoodStock Where GoodCode = N'9133'")))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From Good Where GoodCode = N'9132'")))
+    End Sub
 End Class
