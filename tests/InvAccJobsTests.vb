@@ -43,6 +43,8 @@ Public Class InvAccJobsTests
             Assert.Equal("1352", CStr(G(R, 2)))
             Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
         End Sub)
+        SQLLib.ExecuteX("Update GoodCategory Set AstCode = NULL Where CatCode = 1")
+        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (1351, 1352)")
     End Sub
 
     ' Space on a voucher kind turns its "makes a voucher" flag on in BaseDoc, and again off.
@@ -130,6 +132,8 @@ Public Class InvAccJobsTests
             Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
             Assert.Equal("پيچ 8|1|عدد", String.Join("|", SQLLib.SelectX("Select GoodName, CatCode, CountUnit From Good Where GoodCode = N'9131'").Rows(0).ItemArray))
         End Sub)
+        SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'9131'")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9131'")
     End Sub
 
     ' A new category typed in the categories grid is saved with its account; a category without a name and an unknown account are refused.
@@ -153,6 +157,7 @@ Public Class InvAccJobsTests
             Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
             Assert.Equal("قطعات يدكي|11101", String.Join("|", SQLLib.SelectX("Select CatName, AstCode From GoodCategory Where CatCode = 93").Rows(0).ItemArray))
         End Sub)
+        SQLLib.ExecuteX("Delete From GoodCategory Where CatCode = 93")
     End Sub
 
     ' A new warehouse typed on the warehouses screen is saved; one without a name is refused.
@@ -212,6 +217,8 @@ Public Class InvAccJobsTests
             Assert.Empty(Shown)
             Assert.Equal("پيمانكار ساختمان|93", String.Join("|", SQLLib.SelectX("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 93001").Rows(0).ItemArray))
         End Sub)
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 93001")
+        SQLLib.ExecuteX("Delete From A_DetailClass Where ClassCode = 93")
     End Sub
 
     ' Runs an action answering its message boxes and the error list (Errdlg) it shows; returns their texts.
@@ -245,5 +252,28 @@ Public Class InvAccJobsTests
         Assert.Equal("مهره 8", CStr(TestDb.Scalar("Select GoodName From Good Where GoodCode = N'9133'")))
         Assert.Equal(12, CDbl(TestDb.Scalar("Select Stock From GoodStock Where GoodCode = N'9133'")))
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From Good Where GoodCode = N'9132'")))
+        SQLLib.ExecuteX("Delete From GoodStock Where GoodCode = N'9133'")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9133'")
+    End Sub
+
+    ' The stock-control flag unticked for a warehouse on the flags screen is saved, and ticked again.
+    <Fact>
+    Public Sub StockFlagUntickedForAWarehouseIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Try
+            For Each Flag In {False, True}
+                MainTests.FromRibbon("حسابداري انبار", "تنظيم كردن فلگ موجودي در انبار", Sub(F)
+                    Dim S = CType(F, frmSetflagStock)
+                    Dim R = GridRow(S.fgList, 1, "1")
+                    Assert.Equal("انبار مركزي", S.fgList.TextMatrix(R, 2))
+                    Assert.Equal(Not Flag, CBool(S.fgList(R, 3)))
+                    Typed(S.fgList, R, 3, Flag.ToString)
+                    Assert.Contains("عمليات ثبت انجام شد .", Dialogs.Answering(Sub() S.okbutton.PerformClick()))
+                End Sub)
+                Assert.Equal(Flag, CBool(TestDb.Scalar("Select Stockflag From Inventory Where InvCode = 1")))
+            Next
+        Finally
+            SQLLib.ExecuteX("Update Inventory Set Stockflag = 1 Where InvCode = 1")
+        End Try
     End Sub
 End Class
