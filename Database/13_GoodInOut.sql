@@ -473,10 +473,12 @@ CREATE VIEW factBilled
 AS
 SELECT RD_UID, FactNo FROM FactItem1 WHERE RD_UID IS NOT NULL
 GO
--- May a voucher of the warehouse in the year still change: Mode 11 (12) when a later year holds a receipt (delivery) of the warehouse carrying this year's lines (BaseYear), else 0.
+-- May a voucher of the warehouse in the year still change: Mode 11 (12) when a later year holds a receipt (delivery) of the warehouse carrying this year's lines (BaseYear),
+-- 21 when a stocktaking of the warehouse in the year is dated after the voucher's date (@Date, yyyy/mm/dd), else 0.
 CREATE PROCEDURE I_AllowChangeGLVH @FinancYear nvarchar(4), @InvCode int, @Date nvarchar(10)
 AS
 SELECT CASE WHEN EXISTS (SELECT 1 FROM GoodRecDlv WHERE InvCode = @InvCode AND RDType = 1 AND FinancYear > @FinancYear AND BaseYear = @FinancYear) THEN 11
             WHEN EXISTS (SELECT 1 FROM GoodRecDlv WHERE InvCode = @InvCode AND RDType = 2 AND FinancYear > @FinancYear AND BaseYear = @FinancYear) THEN 12
+            WHEN EXISTS (SELECT 1 FROM I_InvVerify WHERE InvCode = @InvCode AND FinancYear = @FinancYear AND ToDate > dbo.DtoN(@Date)) THEN 21
             ELSE 0 END AS Mode
 GO

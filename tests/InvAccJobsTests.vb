@@ -276,4 +276,26 @@ Public Class InvAccJobsTests
             SQLLib.ExecuteX("Update Inventory Set Stockflag = 1 Where InvCode = 1")
         End Try
     End Sub
+
+    ' A receipt dated before the warehouse's last stocktaking can no longer be edited.
+    <Fact>
+    Public Sub ReceiptDatedBeforeTheLastStocktakingIsNotEditable()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
+        SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9203, 101, 20100, N'1405/01/11')")
+        SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9203, 1, N'1001', 2 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9203")
+        SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, ToDate, strToDate) Values (N'1405', 1, 1, 9301, N'1001', N'-1', 20110, N'1405/01/21')")
+        Try
+            MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+                Dim G = CType(F, frmGoodInOut)
+                G.mseRDNo.Text = "9203"
+                Assert.Empty(Shown(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter))))
+                Assert.Equal("1405/01/11", G.mseStrDate.Text)
+                Assert.Contains("تاريخ آخرين انبار گردانى انبار:1 از تاريخ سند مذكور بزرگتر است", Shown(Sub() G.TlbModify.PerformClick()))
+            End Sub)
+        Finally
+            SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 1 And TagNo = 9301")
+            SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
+        End Try
+    End Sub
 End Class
