@@ -298,4 +298,21 @@ Public Class InvAccJobsTests
             SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
         End Try
     End Sub
+
+    ' A Persian date typed into the converter turns Gregorian when the user leaves the box (Tab), with the Gregorian button then checked; leaving again turns it back.
+    <Fact>
+    Public Sub DateTypedIntoTheConverterTurnsToTheOtherCalendarWhenTheBoxIsLeft()
+        MainTests.FromRibbon("حسابداري انبار", "تبديل تاريخ", Sub(F)
+            Dim D = CType(F, frmDateConvertor)
+            D.maskDate.Focus()
+            D.maskDate.Text = "1405/01/01"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(D.maskDate, "OnValidating", New ComponentModel.CancelEventArgs)))
+            Assert.Equal("2026/03/21", D.maskDate.Text)
+            Assert.True(D._optLan_1.Checked)
+            Members.Invoke(D.maskDate, "OnEnter", EventArgs.Empty)
+            Members.Invoke(D.maskDate, "OnValidating", New ComponentModel.CancelEventArgs)
+            Assert.Equal("1405/01/01", D.maskDate.Text)
+            Assert.True(D._optLan_0.Checked)
+        End Sub)
+    End Sub
 End Class

@@ -1,7 +1,7 @@
 Friend Class frmDateConvertor
 	Inherits DevExpress.XtraEditors.XtraForm
 	''' <summary>
-	''' While True, optLan_CheckedChanged returns before converting anything.
+	''' While True, ConvertTo returns before converting anything.
 	''' </summary>
 	Dim flag As Boolean
 	Dim Changed As Boolean
@@ -33,10 +33,10 @@ Friend Class frmDateConvertor
 		' Reset so only a conversion made by the calls below marks the text as converted.
 		Changed = False
 		If optLan.Item(0).Checked = True Then
-			Call optLan_CheckedChanged(optLan.Item(1), New System.EventArgs())
+			Call ConvertTo(1)
 			flag = True
 		Else
-			Call optLan_CheckedChanged(optLan.Item(0), New System.EventArgs())
+			Call ConvertTo(0)
 			flag = True
 		End If
 		If Changed = True Then
@@ -51,8 +51,11 @@ Friend Class frmDateConvertor
 	End Sub
 
 	Private Sub optLan_CheckedChanged(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles optLan.CheckedChanged
-		If eventSender.Checked Then
-			Dim Index As Short = optLan.GetIndex(eventSender)
+		If eventSender.Checked Then ConvertTo(optLan.GetIndex(eventSender))
+	End Sub
+
+	' Converts the text into the calendar of button Index; maskDate_Validating calls it for the button not yet checked.
+	Private Sub ConvertTo(ByVal Index As Short)
 			' A change raised while flag is set is ignored, so the text is never converted twice.
 			If flag = True Then Exit Sub
 			If maskDate.Text = "____/__/__" Then
@@ -72,7 +75,6 @@ Friend Class frmDateConvertor
 					Changed = True
 				End If
 			End If
-		End If
 	End Sub
 	Function ConvertDateToFarsi_T(ByRef Language_ As String, ByRef strDate_ As String) As String
 		If strDate_ = "" Or strDate_ = "____/__/__" Or strDate_ = "13__/__/__" Then
