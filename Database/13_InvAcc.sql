@@ -577,3 +577,40 @@ LEFT JOIN Good g ON g.GoodCode = v.GoodCode
 LEFT JOIN A_AccDocuments d ON d.FinancYear = v.FinancYear AND d.TempDocNo = v.AutoDocNo
 WHERE v.idEstDoc IS NOT NULL
 GO
+-- A good's picture as frmGood, 013 frmGoodInOut and 005 frmBatch read it (PicData).
+IF COL_LENGTH('GoodPicture', 'PicData') IS NULL ALTER TABLE GoodPicture ADD PicData varbinary(max) NULL
+GO
+-- Stores a good's picture (frmGood): a new row when UpdateFlag is 0, else the good's row is rewritten.
+CREATE PROCEDURE SaveImageGood @GoodCode varchar(20), @Photo image, @UpdateFlag bit
+AS
+IF @UpdateFlag = 0
+    INSERT INTO GoodPicture (GoodCode, PicData) VALUES (@GoodCode, @Photo)
+ELSE
+    UPDATE GoodPicture SET PicData = @Photo WHERE GoodCode = @GoodCode
+GO
+-- Renames a good's code in the goods and in the inventory rows that carry it (frmGoodCodeChange); refused when the old code is
+-- unknown or the new one is taken.
+CREATE PROCEDURE Z_ChangeGoodCode @OldGoodCode nvarchar(30), @NewGoodCode nvarchar(30)
+AS
+IF NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = @OldGoodCode)
+BEGIN
+    RAISERROR (N'كد كالاي قديم تعريف نشده است', 16, 1)
+    RETURN
+END
+IF EXISTS (SELECT 1 FROM Good WHERE GoodCode = @NewGoodCode)
+BEGIN
+    RAISERROR (N'كد كالاي جديد قبلا تعريف شده است', 16, 1)
+    RETURN
+END
+UPDATE Good SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodCompInfo SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodPicture SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodRecDlv SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodStock SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE G_GoodBatch SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodSubs SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE GoodSubs SET SubsGoodCode = @NewGoodCode WHERE SubsGoodCode = @OldGoodCode
+UPDATE GoodRDBase SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE I_InvVerify SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+UPDATE FactItem1 SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
+GO

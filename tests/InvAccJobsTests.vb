@@ -43,6 +43,8 @@ Public Class InvAccJobsTests
             Assert.Equal("1352", CStr(G(R, 2)))
             Assert.Equal(1352, CInt(TestDb.Scalar("Select AstCode From GoodCategory Where CatCode = 1")))
         End Sub)
+        SQLLib.ExecuteX("Update GoodCategory Set AstCode = NULL Where CatCode = 1")
+        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (1351, 1352)")
     End Sub
 
     ' Space on a voucher kind turns its "makes a voucher" flag on in BaseDoc, and again off.
@@ -109,5 +111,208 @@ Public Class InvAccJobsTests
         Finally
             SQLLib.ExecuteX("Delete From GoodRDType Where RDType = 1 And RecDlvType = 193")
         End Try
+    End Sub
+
+    ' A new good typed on the goods screen is saved in its category; a good without a name is refused.
+    <Fact>
+    Public Sub NewGoodIsSavedInItsCategoryAndAGoodWithoutNameIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'9131'")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9131'")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            Assert.Equal("1", G.CatCode.Text)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = "9131"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G._dcmCountunit_1.Text = "عدد"
+            Assert.Contains(".شرح كالا را وارد كنيد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From Good Where GoodCode = N'9131'")))
+            G.GoodName.Text = "پيچ 8"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal("پيچ 8|1|عدد", String.Join("|", SQLLib.SelectX("Select GoodName, CatCode, CountUnit From Good Where GoodCode = N'9131'").Rows(0).ItemArray))
+        End Sub)
+        SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'9131'")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9131'")
+    End Sub
+
+    ' A new category typed in the categories grid is saved with its account; a category without a name and an unknown account are refused.
+    <Fact>
+    Public Sub NewCategoryIsSavedWithItsAccountAndOneWithoutNameOrWithAnUnknownAccountIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodCategory Where CatCode = 93")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory)
+            Dim G = C.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
+            Dim R = G.Rows - 1
+            Typed(G, R, 1, "93")
+            Typed(G, R, 3, "11101")
+            Assert.Contains("نام طبقه را صحيح وارد كنيد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+            Typed(G, R, 2, "قطعات يدكي")
+            Typed(G, R, 3, "99999")
+            Assert.Contains("كد معين معتبر نيست", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodCategory Where CatCode = 93")))
+            Typed(G, R, 3, "11101")
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+            Assert.Equal("قطعات يدكي|11101", String.Join("|", SQLLib.SelectX("Select CatName, AstCode From GoodCategory Where CatCode = 93").Rows(0).ItemArray))
+        End Sub)
+        SQLLib.ExecuteX("Delete From GoodCategory Where CatCode = 93")
+    End Sub
+
+    ' A new warehouse typed on the warehouses screen is saved; one without a name is refused.
+    <Fact>
+    Public Sub NewWarehouseIsSavedAndOneWithoutNameIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From Inventory Where InvCode = 93")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي شعبه /انبار", Sub(F)
+            Dim W = CType(F, frmInv)
+            Assert.Empty(Dialogs.Answering(Sub() W.cmdIns.PerformClick()))
+            W.InvCode.Text = "93"
+            W.DetailCode.Text = "1001"
+            W.txtSharePer.Text = "0"
+            W.CmbInvClass.SelectedIndex = 0
+            Assert.Contains(".نام انبار را وارد كنيد", Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+            W.InvName.Text = "انبار قطعات"
+            Assert.Empty(Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+            Assert.Equal("انبار قطعات|1001|1|1", String.Join("|", SQLLib.SelectX("Select InvName, DetailCode, InvType, invClass From Inventory Where InvCode = 93").Rows(0).ItemArray))
+        End Sub)
+        SQLLib.ExecuteX("Delete From Inventory Where InvCode = 93")
+    End Sub
+
+    ' A detail class added from the classes list, then a detail account added to it from its accounts list (both dialogs of the list screens).
+    <Fact>
+    Public Sub DetailClassAndItsDetailAccountAreAddedFromTheirLists()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 93001")
+        SQLLib.ExecuteX("Delete From A_DetailClass Where ClassCode = 93")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
+            Dim L = CType(F, frmDetailClassIdent)
+            Dim Shown = Dialogs.Answering(Of frmDetailClass)(Sub() L.cmdIns.PerformClick(),
+                Sub(D)
+                    D.ClassCode.Text = "93"
+                    Members.Invoke(D.ClassCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                    D.ClassDesc.Text = "پيمانكاران"
+                    D.classType.SelectedIndex = 0
+                    D.cmdOk.PerformClick()
+                End Sub)
+            Assert.Empty(Shown)
+            Assert.Equal("پيمانكاران", CStr(TestDb.Scalar("Select ClassDesc From A_DetailClass Where ClassCode = 93")))
+            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", 93)
+            Shown = Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
+                Sub(D)
+                    If TypeOf D Is frmDetailAccIdent Then
+                        Dim A = CType(D, frmDetailAccIdent)
+                        A.BeginInvoke(Sub()
+                                          A.cmdIns.PerformClick()
+                                          A.cmdExit.PerformClick()
+                                      End Sub)
+                    ElseIf TypeOf D Is frmDetailAcc Then
+                        Dim E = CType(D, frmDetailAcc)
+                        E.DetailAccCode.Text = "93001"
+                        E.DetailAccDesc.Text = "پيمانكار ساختمان"
+                        E.cmdOk.PerformClick()
+                    End If
+                End Sub)
+            Assert.Empty(Shown)
+            Assert.Equal("پيمانكار ساختمان|93", String.Join("|", SQLLib.SelectX("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 93001").Rows(0).ItemArray))
+        End Sub)
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 93001")
+        SQLLib.ExecuteX("Delete From A_DetailClass Where ClassCode = 93")
+    End Sub
+
+    ' Runs an action answering its message boxes and the error list (Errdlg) it shows; returns their texts.
+    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+        Dim Errs As New List(Of String)
+        Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
+                                                       For Each L As ListBox In F.Controls.Find("lstErrors", True)
+                                                           Errs.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                       Next
+                                                       F.Close()
+                                                   End Sub)
+        Return Boxes.Concat(Errs).ToList()
+    End Function
+
+    ' A good's code changed on the code-change screen is changed in its stock rows too; a new code already in use is refused.
+    <Fact>
+    Public Sub GoodCodeChangeRenamesTheGoodAndItsStockAndRefusesACodeInUse()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodStock Where GoodCode In (N'9132', N'9133')")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9132', N'9133')")
+        SQLLib.ExecuteX("Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'9132', N'مهره 8', 1, N'عدد')")
+        SQLLib.ExecuteX("Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchYear, Stock) Values (N'1405', 1, N'9132', N'1405', 12)")
+        MainTests.FromRibbon("حسابداري انبار", "تغيير كد كالا", Sub(F)
+            Dim C = CType(F, frmGoodCodeChange)
+            C.OldGoodCode.Text = "9132"
+            C.txtNewGoodCode.Text = "1001"
+            Assert.Contains("كد كالاي جديد قبلا تعريف شده است", String.Join(" ", Shown(Sub() C.Command1.PerformClick())))
+            C.txtNewGoodCode.Text = "9133"
+            Assert.Contains("اتمام جايگزيني", Shown(Sub() C.Command1.PerformClick()))
+        End Sub)
+        Assert.Equal("مهره 8", CStr(TestDb.Scalar("Select GoodName From Good Where GoodCode = N'9133'")))
+        Assert.Equal(12, CDbl(TestDb.Scalar("Select Stock From GoodStock Where GoodCode = N'9133'")))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From Good Where GoodCode = N'9132'")))
+        SQLLib.ExecuteX("Delete From GoodStock Where GoodCode = N'9133'")
+        SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9133'")
+    End Sub
+
+    ' The stock-control flag unticked for a warehouse on the flags screen is saved, and ticked again.
+    <Fact>
+    Public Sub StockFlagUntickedForAWarehouseIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Try
+            For Each Flag In {False, True}
+                MainTests.FromRibbon("حسابداري انبار", "تنظيم كردن فلگ موجودي در انبار", Sub(F)
+                    Dim S = CType(F, frmSetflagStock)
+                    Dim R = GridRow(S.fgList, 1, "1")
+                    Assert.Equal("انبار مركزي", S.fgList.TextMatrix(R, 2))
+                    Assert.Equal(Not Flag, CBool(S.fgList(R, 3)))
+                    Typed(S.fgList, R, 3, Flag.ToString)
+                    Assert.Contains("عمليات ثبت انجام شد .", Dialogs.Answering(Sub() S.okbutton.PerformClick()))
+                End Sub)
+                Assert.Equal(Flag, CBool(TestDb.Scalar("Select Stockflag From Inventory Where InvCode = 1")))
+            Next
+        Finally
+            SQLLib.ExecuteX("Update Inventory Set Stockflag = 1 Where InvCode = 1")
+        End Try
+    End Sub
+
+    ' A receipt dated before the warehouse's last stocktaking can no longer be edited.
+    <Fact>
+    Public Sub ReceiptDatedBeforeTheLastStocktakingIsNotEditable()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
+        SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9203, 101, 20100, N'1405/01/11')")
+        SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9203, 1, N'1001', 2 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9203")
+        SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, ToDate, strToDate) Values (N'1405', 1, 1, 9301, N'1001', N'-1', 20110, N'1405/01/21')")
+        Try
+            MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+                Dim G = CType(F, frmGoodInOut)
+                G.mseRDNo.Text = "9203"
+                Assert.Empty(Shown(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter))))
+                Assert.Equal("1405/01/11", G.mseStrDate.Text)
+                Assert.Contains("تاريخ آخرين انبار گردانى انبار:1 از تاريخ سند مذكور بزرگتر است", Shown(Sub() G.TlbModify.PerformClick()))
+            End Sub)
+        Finally
+            SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 1 And TagNo = 9301")
+            SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
+        End Try
+    End Sub
+
+    ' A Persian date typed into the converter turns Gregorian when the user leaves the box (Tab), with the Gregorian button then checked; leaving again turns it back.
+    <Fact>
+    Public Sub DateTypedIntoTheConverterTurnsToTheOtherCalendarWhenTheBoxIsLeft()
+        MainTests.FromRibbon("حسابداري انبار", "تبديل تاريخ", Sub(F)
+            Dim D = CType(F, frmDateConvertor)
+            D.maskDate.Focus()
+            D.maskDate.Text = "1405/01/01"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(D.maskDate, "OnValidating", New ComponentModel.CancelEventArgs)))
+            Assert.Equal("2026/03/21", D.maskDate.Text)
+            Assert.True(D._optLan_1.Checked)
+            Members.Invoke(D.maskDate, "OnEnter", EventArgs.Empty)
+            Members.Invoke(D.maskDate, "OnValidating", New ComponentModel.CancelEventArgs)
+            Assert.Equal("1405/01/01", D.maskDate.Text)
+            Assert.True(D._optLan_0.Checked)
+        End Sub)
     End Sub
 End Class
