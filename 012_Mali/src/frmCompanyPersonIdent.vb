@@ -128,7 +128,7 @@ Friend Class frmCompanyPersonIdent
 	
 	
 	Private Sub cmdMaxDet_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdMaxDet.Click
-		If detailClass.SelectedValue <> "" Then
+		If CStr(detailClass.SelectedValue) <> "" Then
 			Dim rs As DataView
 			rs = New DataView(SQLLib.SelectX("select max(detailAccCode) as DetailAccCode from A_detailAccIdent where detailClass = " & detailClass.SelectedValue, Nothing, "", True, 0, 200, False, False, 3600))
 			If rs.Count = 0 Or IsDBNull(rs(0)("DetailAccCode")) Then
@@ -453,7 +453,7 @@ Friend Class frmCompanyPersonIdent
 			rs = New DataView(SQLLib.UseX("a_detailAccIdent", "detailAccCode=" & CompanyCode.Text, Nothing, "", 0, 200, False, 3600))
 			If rs.Count > 0 Then
 				temp1 = "UPDATE A_DetailAccIdent SET DetailAccDesc = '" & Replace(Trim(DetailAccDesc.Text), "'", "''") & "' "
-				If detailClass.SelectedValue <> "" Then
+				If CStr(detailClass.SelectedValue) <> "" Then
 					temp1 = temp1 & ", detailClass = " & detailClass.SelectedValue
 				Else
 					temp1 = temp1 & ", detailClass = null"
@@ -475,7 +475,7 @@ Friend Class frmCompanyPersonIdent
                 SQLLib.ExecuteX(temp1, False, 200, False, True, 0, Nothing)
             Else
                 temp2 = "insert into A_DetailAccIdent(detailAccCode, detailAccDesc, detailClass, groupId) values( " & CompanyCode.Text & ", '" & Replace(DetailAccDesc.Text, "'", "''") & "', "
-                If detailClass.SelectedValue <> "" Then
+                If CStr(detailClass.SelectedValue) <> "" Then
                     temp2 = temp2 & detailClass.SelectedValue & ", "
                 Else
                     temp2 = temp2 & " null, "
@@ -498,6 +498,7 @@ Friend Class frmCompanyPersonIdent
             Pub1.cond = " CompanyCode = " & CompanyCode.Text
             rs1 = New DataView(SQLLib.UseX("CompanyPersonIdent", Pub1.cond, Nothing, "", 0, 200, False, 3600))
             With rs1
+                Dim IsNew As Boolean = .Count = 0
                 If .Count = 0 Then
                     ' Val of an empty count is 0, so the first add gives Str(1) = " 1", with a
                     ' leading space.
@@ -555,6 +556,14 @@ Friend Class frmCompanyPersonIdent
 
                 rs1(0)("BankName") = txtBankName.Text
                 rs1(0)("Account") = txtAccount.Text
+                ' The row set above is written to the table (it was only kept in memory): inserted when new, rewritten otherwise.
+                Dim Flds() As String = {"Fax", "Tel", "Address", "CreditDate", "PType", "BPlace", "IdNo", "BDate", "FatherName", "IssuePlace", "LawyerCode", "StockMarketCode", "BankName", "Account"}
+                Dim cmdRow As New SqlClient.SqlCommand(If(IsNew, "Insert Into CompanyPersonIdent (CompanyCode, " & String.Join(", ", Flds) & ") Values (@CompanyCode, @" & String.Join(", @", Flds) & ")",
+                    "Update CompanyPersonIdent Set " & String.Join(", ", Flds.Select(Function(F) F & " = @" & F)) & " Where CompanyCode = @CompanyCode"), Pub1.MyCn)
+                For Each F As String In Flds.Concat({"CompanyCode"})
+                    cmdRow.Parameters.AddWithValue("@" & F, rs1(0)(F))
+                Next
+                cmdRow.ExecuteNonQuery()
                 .Table.AcceptChanges()
                 .Table.Reset()
                 .Dispose()
