@@ -46,4 +46,63 @@ Public Class MaliJobs2Tests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 3961 Delete From A_DetailAccIdent Where DetailAccCode = 3961"))
         End Try
     End Sub
+
+    ' Two balanced vouchers of 1405/03/10-11 of our own numbers: sales on credit to detail 1001, then cash received.
+    Private Shared Sub Vouchers(ByVal Keep As Boolean)
+        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9971 Exec A_spDeleteDoc N'1405', 9972 " & If(Not Keep, "",
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9971, 9971, N'فروش نسيه', " & DateConvert.DtoN("1405/03/10") & ", N'1405/03/10', 20, 1) " &
+                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9972, 9972, N'وصول', " & DateConvert.DtoN("1405/03/11") & ", N'1405/03/11', 20, 1) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9971, 11301, 1001, N'فروش', 8000000, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9971, 61101, 1001, N'فروش', 0, 8000000) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9972, 11101, 1001, N'وصول', 3000000, 0) " &
+                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9972, 11301, 1001, N'وصول', 0, 3000000)")))
+    End Sub
+
+    ' The detail balance of a subsidiary account (frmDetOverView), reached from the detail-class balance: class 1, its detail 1001, the subsidiary
+    ' accounts of 1001, Enter in that list; 11301 typed lists its detail 1001, and its ledger lists the two vouchers.
+    <Fact>
+    Public Sub SubsidiaryDetailBalanceFromTheClassBalance()
+        Vouchers(True)
+        Try
+            MaliJobsTests.FromRibbon("تراز طبقه تفصيل", Sub(F)
+                Dim O = CType(F, Mali.frmDetClasOverView)
+                O.SDocDate.Text = "1405/03/10" : O.EDocDate.Text = "1405/03/11"
+                Assert.Empty(MaliJobsTests.Yes(Sub() Members.Invoke(O.EDocDate, "OnKeyDown", New KeyEventArgs(Keys.Return))))
+                Dim Seen As New List(Of String)
+                Dim Texts = Dialogs.Answering(Of Form)(Sub() O.Book.PerformClick(),
+                    Sub(D)
+                        If TypeOf D Is Mali.frmDetTarazView Then
+                            D.BeginInvoke(Sub()
+                                              CType(D, Mali.frmDetTarazView).ObservIntDetail.PerformClick()
+                                              D.Close()
+                                          End Sub)
+                        ElseIf TypeOf D Is Mali.frmAstTarazView Then
+                            D.BeginInvoke(Sub()
+                                              Try ' (an error here is seen in the list, not left to hang the dialog)
+                                                  Members.Invoke(CType(D, Mali.frmAstTarazView).dgBallance, "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                                  Dim V = Application.OpenForms.OfType(Of Mali.frmDetOverView).Single
+                                                  V.SDocDate.Text = "1405/03/10" : V.EDocDate.Text = "1405/03/11" : V.AstAccCode.Text = "11301"
+                                                  Members.Invoke(V.AstAccCode, "OnKeyDown", New KeyEventArgs(Keys.Return))
+                                                  Seen.AddRange(Enumerable.Range(1, V.dgBallance.Rows - 1).Select(Function(R) V.dgBallance.TextMatrix(R, 0) & " " & V.dgBallance.TextMatrix(R, 1) & " " & V.dgBallance.TextMatrix(R, 2) & " " & V.dgBallance.TextMatrix(R, 3)))
+                                                  Seen.Add(V.SumRemain.Text & V.RS.Text)
+                                                  V.ObservIntDetail.PerformClick()
+                                                  V.Close()
+                                              Catch Ex As Exception
+                                                  Seen.Add(Ex.Message)
+                                              End Try
+                                              D.Close()
+                                          End Sub)
+                        ElseIf TypeOf D Is Mali.frmObsrvIntDetail Then
+                            Dim G = CType(D, Mali.frmObsrvIntDetail).DetailGrid
+                            Seen.AddRange(Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Select(Function(R) G.TextMatrix(R, 0) & " " & G.TextMatrix(R, 3) & " " & G.TextMatrix(R, 4)))
+                            D.Close()
+                        End If
+                    End Sub)
+                Assert.Empty(Texts)
+                Assert.Equal({"1001 انبار مركزي 8000000 3000000", "5,000,000بد", "9971 8000000 0", "9972 0 3000000"}, Seen.ToArray())
+            End Sub)
+        Finally
+            Vouchers(False)
+        End Try
+    End Sub
 End Class
