@@ -483,3 +483,46 @@ UPDATE A_FinancYearInf SET EndDocNo = @ENo WHERE FinancYear = @FinancYear
 UPDATE A_FinancYearInf SET StartDocNo = @SNo WHERE FinancYear = @Next
 SELECT @ENo AS EndDocNo, @SNo AS StartDocNo
 GO
+-- The voucher transfer (frmTransfereAcc): the vouchers listed in the caller's #TempDocNo (FinancYear, TempDocNo) are copied with their lines
+-- from database @Source into database @Des, under the caller's user (@UserCode) and, where the voucher names none, system (@SystemCode).
+-- @OverWrite 1 replaces a voucher of the same number in @Des; else @Ovr 0 keeps the number (refused when @Des has it) and @Ovr 1 puts
+-- the voucher after @Des's last number of its year. Each row gets Operation 0 (copied), 1 (refused, [Desc] why) or 2 (copied under another
+-- number, [Desc] which). The automatic-voucher link (A_AccAutoDocId) belongs to the source database's documents and is not carried.
+CREATE PROCEDURE A_spTransAccDocuments @Des nvarchar(128), @Source nvarchar(128), @OverWrite int, @Ovr int, @UserCode int, @SystemCode int
+AS
+SET NOCOUNT ON
+DECLARE @S nvarchar(300), @D nvarchar(300), @Sql nvarchar(4000), @Y nvarchar(4), @No int, @NewNo int, @InSource int, @InDes int
+SELECT @S = QUOTENAME(@Source) + N'.dbo.', @D = QUOTENAME(@Des) + N'.dbo.'
+DECLARE Docs CURSOR LOCAL FOR SELECT FinancYear, TempDocNo FROM #TempDocNo
+OPEN Docs
+FETCH NEXT FROM Docs INTO @Y, @No
+WHILE @@FETCH_STATUS = 0
+BEGIN
+    SET @Sql = N'SELECT @InSource = (SELECT COUNT(*) FROM ' + @S + N'A_AccDocuments WHERE FinancYear = @Y AND TempDocNo = @No), ' +
+               N'@InDes = (SELECT COUNT(*) FROM ' + @D + N'A_AccDocuments WHERE FinancYear = @Y AND TempDocNo = @No), ' +
+               N'@NewNo = (SELECT ISNULL(MAX(TempDocNo), 0) + 1 FROM ' + @D + N'A_AccDocuments WHERE FinancYear = @Y)'
+    EXEC sp_executesql @Sql, N'@Y nvarchar(4), @No int, @InSource int OUTPUT, @InDes int OUTPUT, @NewNo int OUTPUT', @Y = @Y, @No = @No, @InSource = @InSource OUTPUT, @InDes = @InDes OUTPUT, @NewNo = @NewNo OUTPUT
+    IF @InSource = 0
+        UPDATE #TempDocNo SET Operation = 1, [Desc] = N'سند در مبدا وجود ندارد' WHERE FinancYear = @Y AND TempDocNo = @No
+    ELSE IF @InDes > 0 AND @OverWrite = 0 AND @Ovr = 0
+        UPDATE #TempDocNo SET Operation = 1, [Desc] = N'سند با اين شماره در مقصد وجود دارد' WHERE FinancYear = @Y AND TempDocNo = @No
+    ELSE
+    BEGIN
+        IF @OverWrite = 1 OR @Ovr = 0 SET @NewNo = @No
+        SET @Sql = N'DELETE FROM ' + @D + N'A_AccDocItems WHERE FinancYear = @Y AND TempDocNo = @NewNo ' +
+                   N'DELETE FROM ' + @D + N'A_AccDocuments WHERE FinancYear = @Y AND TempDocNo = @NewNo ' +
+                   N'INSERT INTO ' + @D + N'A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AlDocNo, TotalDocNo, AutoFlag, SystemCode, UserCode, OKUserCode, DocStatus, DocOpCode) ' +
+                   N'SELECT FinancYear, @NewNo, DocDesc, DocDate, strDocDate, AlDocNo, TotalDocNo, AutoFlag, ISNULL(SystemCode, @SystemCode), @UserCode, OKUserCode, DocStatus, DocOpCode FROM ' + @S + N'A_AccDocuments WHERE FinancYear = @Y AND TempDocNo = @No ' +
+                   N'INSERT INTO ' + @D + N'A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount, SecondAmount, GoodCode, InvCode, RDType, RDNo, BaseYear, BaseTypeNo, BaseNo) ' +
+                   N'SELECT FinancYear, @NewNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount, SecondAmount, GoodCode, InvCode, RDType, RDNo, BaseYear, BaseTypeNo, BaseNo FROM ' + @S + N'A_AccDocItems WHERE FinancYear = @Y AND TempDocNo = @No ORDER BY idRow'
+        EXEC sp_executesql @Sql, N'@Y nvarchar(4), @No int, @NewNo int, @UserCode int, @SystemCode int', @Y, @No, @NewNo, @UserCode, @SystemCode
+        IF @NewNo = @No
+            UPDATE #TempDocNo SET Operation = 0, [Desc] = NULL WHERE FinancYear = @Y AND TempDocNo = @No
+        ELSE
+            UPDATE #TempDocNo SET Operation = 2, [Desc] = N'با شماره ' + CAST(@NewNo AS nvarchar(10)) + N' منتقل شد' WHERE FinancYear = @Y AND TempDocNo = @No
+    END
+    FETCH NEXT FROM Docs INTO @Y, @No
+END
+CLOSE Docs
+DEALLOCATE Docs
+GO

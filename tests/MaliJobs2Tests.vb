@@ -105,4 +105,60 @@ Public Class MaliJobs2Tests
             Vouchers(False)
         End Try
     End Sub
+
+    ' Ticks the transfer list's rows of our two vouchers (9971, 9972) as a user does, with Space on their check cell.
+    Private Shared Sub Tick(ByVal T As Mali.frmTransfereAcc)
+        For Each R In Enumerable.Range(1, T.fglist.Rows - 1).Where(Function(I) T.fglist.TextMatrix(I, 9) = "9971" OrElse T.fglist.TextMatrix(I, 9) = "9972")
+            T.fglist.Select(R, 1)
+            Members.Invoke(T.fglist, "OnKeyDown", New KeyEventArgs(Keys.Space))
+        Next
+    End Sub
+
+    ' The transfer list's result texts of our two vouchers.
+    Private Shared Function Results(ByVal T As Mali.frmTransfereAcc) As String()
+        Return Enumerable.Range(1, T.fglist.Rows - 1).Where(Function(I) T.fglist.TextMatrix(I, 9) = "9971" OrElse T.fglist.TextMatrix(I, 9) = "9972").Select(Function(I) T.fglist.TextMatrix(I, 7)).ToArray()
+    End Function
+
+    ' The voucher transfer: our two vouchers are sent with their lines to a second company database on this server (mistrans), after its last number,
+    ' then under their own numbers; sent again under their numbers they are refused (the destination has them).
+    <Fact>
+    Public Sub VouchersAreSentToAnotherDatabase()
+        Vouchers(True)
+        Dim Sent = Function() As String
+                       Dim R As String = Nothing
+                       Ui.Run(Sub() R = String.Join(" ", SQLLib.SelectX("Select D.TempDocNo, D.DocDesc, Count(*) As N, Sum(I.DebtPrice) As S From [mistrans].dbo.A_AccDocuments D Join [mistrans].dbo.A_AccDocItems I On I.FinancYear = D.FinancYear And I.TempDocNo = D.TempDocNo " &
+                                                                        "Where D.FinancYear = N'1405' Group By D.TempDocNo, D.DocDesc Order By D.TempDocNo").Rows.Cast(Of DataRow).Select(Function(X) X(0) & ":" & X(1) & ":" & X(2) & ":" & Val(CStr(X(3))))))
+                       Return R
+                   End Function
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From [mistrans].dbo.A_AccDocItems Delete From [mistrans].dbo.A_AccDocuments"))
+        Try
+            MaliJobsTests.FromRibbon("انتقال اسناد حسابداري", Sub(F)
+                Dim T = CType(F, Mali.frmTransfereAcc)
+                T.comServers.Text = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT") : T.txtLogin.Text = "admin" : T.txtPassword.Text = "admin"
+                Assert.Empty(MaliJobsTests.Yes(Sub() T.cmdConnect.PerformClick()))
+                Assert.Contains("mistrans", T.comDestination.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                T.optSend.Checked = True : T.comDestination.Text = "mistrans"
+                Assert.Empty(MaliJobsTests.Yes(Sub() T.cmdRet.PerformClick()))
+                ' As it opens: after the destination's last number (a fresh database: 1 and 2), each row saying so.
+                Tick(T)
+                Assert.True(T.cmdTransfere.Enabled)
+                Assert.Empty(MaliJobsTests.Yes(Sub() T.cmdTransfere.PerformClick()))
+                Assert.Equal({"با شماره 1 منتقل شد", "با شماره 2 منتقل شد"}, Results(T))
+                Assert.Equal("1:فروش نسيه:2:8000000 2:وصول:2:3000000", Sent())
+                ' Keeping their numbers.
+                T.optMyNo.Checked = True
+                Tick(T)
+                Assert.Empty(MaliJobsTests.Yes(Sub() T.cmdTransfere.PerformClick()))
+                Assert.Equal({"", ""}, Results(T))
+                Assert.Equal("1:فروش نسيه:2:8000000 2:وصول:2:3000000 9971:فروش نسيه:2:8000000 9972:وصول:2:3000000", Sent())
+                ' Again: the destination has those numbers.
+                Tick(T)
+                Assert.Empty(MaliJobsTests.Yes(Sub() T.cmdTransfere.PerformClick()))
+                Assert.Equal({"سند با اين شماره در مقصد وجود دارد", "سند با اين شماره در مقصد وجود دارد"}, Results(T))
+                Assert.Equal("1:فروش نسيه:2:8000000 2:وصول:2:3000000 9971:فروش نسيه:2:8000000 9972:وصول:2:3000000", Sent())
+            End Sub)
+        Finally
+            Vouchers(False)
+        End Try
+    End Sub
 End Class

@@ -492,14 +492,14 @@ LocalErr:
         Dim i As Integer
         With fglist
 
-            If eventArgs.Col = 1 And .TextMatrix(eventArgs.Row, 1) = "-1" Then
+            If eventArgs.Col = 1 And .Cell(CellPropertySettings.flexcpChecked, eventArgs.Row, 1, eventArgs.Row, 1) = CellCheckedSettings.flexChecked Then
                 If .TextMatrix(eventArgs.Row, 7) <> "" Then
                     .Cell(CellPropertySettings.flexcpFontStrikethru, eventArgs.Row, 7, eventArgs.Row, 7) = True
                 End If
 
                 .Cell(CellPropertySettings.flexcpBackColor, eventArgs.Row, 1, eventArgs.Row, .Cols - 1) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.White)
 
-            ElseIf eventArgs.Col = 1 And .TextMatrix(eventArgs.Row, 1) = "0" Then
+            ElseIf eventArgs.Col = 1 And .Cell(CellPropertySettings.flexcpChecked, eventArgs.Row, 1, eventArgs.Row, 1) = CellCheckedSettings.flexUnchecked Then
                 If .TextMatrix(eventArgs.Row, 7) <> "" Then
                     .Cell(CellPropertySettings.flexcpFontStrikethru, eventArgs.Row, 7, eventArgs.Row, 7) = False
                 End If
@@ -516,13 +516,13 @@ LocalErr:
                 End Select
             End If
 
-            ' The button stays enabled while any row remains checked ("-1").
-            If eventArgs.Row > 0 And .TextMatrix(eventArgs.Row, 1) = "-1" Then
+            ' The button stays enabled while any row remains checked.
+            If eventArgs.Row > 0 AndAlso .Cell(CellPropertySettings.flexcpChecked, eventArgs.Row, 1, eventArgs.Row, 1) = CellCheckedSettings.flexChecked Then
                 cmdTransfere.Enabled = True
             Else
                 cmdTransfere.Enabled = False
                 For i = 1 To .Rows - 1
-                    If (.TextMatrix(i, Selection) = "-1") Then
+                    If .Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = CellCheckedSettings.flexChecked Then
                         cmdTransfere.Enabled = True
                         Exit For
                     End If
@@ -547,6 +547,8 @@ LocalErr:
 		
 		CFP(Me)
 		fglist.ColHidden(Image1) = True
+		' The result icons (IconOk, IconError, Iconwarning) that Complite_fglist shows; the designer's image stream is not in the .resx.
+		imgCalculateStep.Images.AddRange({SystemIcons.Information.ToBitmap(), SystemIcons.Error.ToBitmap(), SystemIcons.Warning.ToBitmap()})
 
         UserAcR = UserAccess.AccessRight(CShort(MyUserCode), objConnect.SystemCode, 920002)
 
@@ -658,7 +660,7 @@ LocalErr:
             Dim tmpVar As Object
 
             For i = 1 To .Rows - 1
-                If .TextMatrix(i, Selection) = "-1" Then
+                If .Cell(CellPropertySettings.flexcpChecked, i, Selection, i, Selection) = CellCheckedSettings.flexChecked Then
                     .Row = i
                     s1 = Trim(.TextMatrix(i, clFinancYear))
                     s2 = Trim(.TextMatrix(i, clTempDocNo))
@@ -673,19 +675,19 @@ LocalErr:
 
                     tmpVar = dr("Operation")
                     If tmpVar = 0 Then
-                        ' Image index is Operation + 1, matching IconOk, IconError and
-                        ' Iconwarning.
-                        .Cell(CellPropertySettings.flexcpPicture, i, Image1, i, Image1) = imgCalculateStep.Images.Item(dr("Operation") + 1).Picture
+                        ' Image index is Operation: the images of IconOk, IconError and
+                        ' Iconwarning in that order.
+                        .Cell(CellPropertySettings.flexcpPicture, i, Image1, i, Image1) = imgCalculateStep.Images(dr("Operation"))
                         .Cell(CellPropertySettings.flexcpBackColor, i, Selection, i, .Cols - 1) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Lime) 'سبز
                         .TextMatrix(i, Selection) = "0"
                         .RowData(i) = 3
                     ElseIf tmpVar = 1 Then
-                        .Cell(CellPropertySettings.flexcpPicture, i, Image1, i, Image1) = imgCalculateStep.Images.Item(dr("Operation") + 1).Picture
+                        .Cell(CellPropertySettings.flexcpPicture, i, Image1, i, Image1) = imgCalculateStep.Images(dr("Operation"))
                         .Cell(CellPropertySettings.flexcpBackColor, i, Selection, i, .Cols - 1) = &HC0C0FF
                         .TextMatrix(i, Selection) = "-1"
                         .RowData(i) = 1
                     ElseIf tmpVar = 2 Then
-                        .Cell(CellPropertySettings.flexcpPicture, i, Image1, i, Image1) = imgCalculateStep.Images.Item(dr("Operation") + 1).Picture
+                        .Cell(CellPropertySettings.flexcpPicture, i, Image1, i, Image1) = imgCalculateStep.Images(dr("Operation"))
                         .Cell(CellPropertySettings.flexcpBackColor, i, Selection, i, .Cols - 1) = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Yellow) 'زرد
                         .TextMatrix(i, Selection) = "0"
                         .RowData(i) = 2
