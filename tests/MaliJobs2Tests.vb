@@ -161,4 +161,36 @@ Public Class MaliJobs2Tests
             Vouchers(False)
         End Try
     End Sub
+
+    ' The sync of vouchers (FrmSyncDocs): the vouchers of 1405/03/10-11 are copied with their lines to the other database (mistrans) typed as the destination.
+    <Fact>
+    Public Sub VouchersAreSyncedToAnotherDatabase()
+        Vouchers(True)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From [mistrans].dbo.A_AccDocItems Delete From [mistrans].dbo.A_AccDocuments"))
+        Try
+            MaliJobsTests.FromRibbon("انتقال اسناد مالی و کلیه اطلاعات مرتبط", Sub(F)
+                Dim S = CType(F, Mali.frmSyncDocs)
+                Dim Me_ = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT")
+                Assert.True(S.txtDdb.Enabled AndAlso S.txtDatabaseNameD.Enabled) ' (the destination is typed by a developer user such as admin; others take it from the settings)
+                S.txtDatabaseNameS.Text = Me_ : S.txtDatabaseNameD.Text = Me_ : S.txtDdb.Text = "mistrans"
+                S.TxtUserS.Text = "admin" : S.TxtPassS.Text = "admin" : S.TxtUserD.Text = "admin" : S.TxtPassD.Text = "admin"
+                S.MskDateFrom.Text = "1405/03/10" : S.MskDateTo.Text = "1405/03/11"
+                Dim Texts = MaliJobsTests.Yes(Sub()
+                                                  S.CmdSync.PerformClick()
+                                                  Dim Until = Now.AddSeconds(60)
+                                                  While Not S.CmdSync.Enabled AndAlso Now < Until
+                                                      Application.DoEvents() : Threading.Thread.Sleep(50)
+                                                  End While
+                                              End Sub)
+                Assert.Empty(Texts)
+                Assert.True(S.CmdSync.Enabled)
+            End Sub)
+            Dim R As String = Nothing
+            Ui.Run(Sub() R = String.Join(" ", SQLLib.SelectX("Select D.TempDocNo, Count(*) As N From [mistrans].dbo.A_AccDocuments D Join [mistrans].dbo.A_AccDocItems I On I.FinancYear = D.FinancYear And I.TempDocNo = D.TempDocNo " &
+                                                             "Where D.FinancYear = N'1405' And D.TempDocNo In (9971, 9972) Group By D.TempDocNo Order By D.TempDocNo").Rows.Cast(Of DataRow).Select(Function(X) X(0) & ":" & X(1))))
+            Assert.Equal("9971:2 9972:2", R)
+        Finally
+            Vouchers(False)
+        End Try
+    End Sub
 End Class
