@@ -300,3 +300,10 @@ CREATE TABLE I_RDTypeInvAllow (
     PRIMARY KEY (InvCode, RDType, RecDlvType)
 )
 GO
+-- The goods with their category and feature values (012's frmDetSpecSearch searches them by category and Spec1..15).
+CREATE VIEW I_vwGoodSpec
+AS
+SELECT G.GoodCode, G.GoodName, G.CountUnit, G.CatCode, C.Spec1, C.Spec2, C.Spec3, C.Spec4, C.Spec5, C.Spec6, C.Spec7, C.Spec8, C.Spec9, C.Spec10,
+    C.Spec11, C.Spec12, C.Spec13, C.Spec14, C.Spec15
+FROM Good G INNER JOIN GoodCompInfo C ON C.GoodCode = G.GoodCode
+GO

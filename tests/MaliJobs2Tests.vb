@@ -193,4 +193,43 @@ Public Class MaliJobs2Tests
             Vouchers(False)
         End Try
     End Sub
+
+    ' Types a criteria cell of the feature search as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        G.FinishEditing()
+    End Sub
+
+    ' Goods searched by feature: the category 9981 shows its two features; red lists 998101 and 998103, red and large 998101 alone, and OK hands it back.
+    <Fact>
+    Public Sub GoodsSearchedByFeature()
+        Dim Features As Integer
+        Ui.Run(Sub() Features = CInt(TestDb.Scalar("Select Count(*) From GoodCatFeature")))
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodCatFeature (SpecDesc1, SpecDesc2) Select N'رنگ', N'اندازه' Where Not Exists (Select 1 From GoodCatFeature) " &
+                   "Delete From GoodCompInfo Where GoodCode Like N'99810_' Delete From Good Where GoodCode Like N'99810_' Delete From GoodCategory Where CatCode = 9981 " &
+                   "Insert Into GoodCategory (CatCode, CatName, SpecDesc1, SpecDesc2) Values (9981, N'پوشاك', 1, 1) " &
+                   "Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'998101', N'پيراهن قرمز بزرگ', 9981, N'عدد') Insert Into GoodCompInfo (GoodCode, Spec1, Spec2) Values (N'998101', N'قرمز', N'بزرگ') " &
+                   "Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'998102', N'پيراهن آبي بزرگ', 9981, N'عدد') Insert Into GoodCompInfo (GoodCode, Spec1, Spec2) Values (N'998102', N'آبي', N'بزرگ') " &
+                   "Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'998103', N'پيراهن قرمز كوچك', 9981, N'عدد') Insert Into GoodCompInfo (GoodCode, Spec1, Spec2) Values (N'998103', N'قرمز', N'كوچك')"))
+        Try
+            MaliJobsTests.FromRibbon("فرم جستجوي كالا بر حسب ويژگي", Sub(F)
+                Dim S = CType(F, Mali.frmDetSpecSearch)
+                S.cboGoodCat.SelectedValue = 9981
+                Assert.Equal({False, False, True}, {S.fgCriteria.ColHidden(1), S.fgCriteria.ColHidden(2), S.fgCriteria.ColHidden(3)})
+                Typed(S.fgCriteria, 1, 1, "قرمز")
+                S.cmdSrch.PerformClick()
+                Assert.Equal({"998101 پيراهن قرمز بزرگ قرمز بزرگ", "998103 پيراهن قرمز كوچك قرمز كوچك"}, Enumerable.Range(1, S.fgList.Rows - 1).Select(Function(R) S.fgList.TextMatrix(R, 1) & " " & S.fgList.TextMatrix(R, 2) & " " & S.fgList.TextMatrix(R, 4) & " " & S.fgList.TextMatrix(R, 5)).ToArray())
+                Typed(S.fgCriteria, 1, 2, "بزرگ")
+                S.cmdSrch.PerformClick()
+                Assert.Equal({"998101"}, Enumerable.Range(1, S.fgList.Rows - 1).Select(Function(R) S.fgList.TextMatrix(R, 1)).ToArray())
+                S.fgList.Row = 1
+                S.cmdOK.PerformClick()
+                Assert.Equal({"998101", "پيراهن قرمز بزرگ"}, {CStr(InvAcc.Dsc_Srch.fvpCode), CStr(InvAcc.Dsc_Srch.fvpDesc)})
+            End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode Like N'99810_' Delete From Good Where GoodCode Like N'99810_' Delete From GoodCategory Where CatCode = 9981" & If(Features = 0, " Delete From GoodCatFeature", "")))
+        End Try
+    End Sub
 End Class

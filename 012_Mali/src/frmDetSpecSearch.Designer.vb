@@ -161,6 +161,7 @@ Partial Class frmDetSpecSearch
         '
         'cboGoodCat
         '
+        Me.cboGoodCat.DataSource = Me.adcGoodCat
         Me.cboGoodCat.DisplayMember = "CatName"
         Me.cboGoodCat.FormattingEnabled = True
         Me.cboGoodCat.Location = New System.Drawing.Point(303, 13)

@@ -15,12 +15,12 @@ Friend Class frmDetSpecSearch
         '-- find selected category in binding source
         With adcGoodCat
             .Sort = "CatCode"
-            .Find("CatCode", cboGoodCat.SelectedValue)
+            .Position = .Find("CatCode", cboGoodCat.SelectedValue)
         End With
 
         For i As Short = 1 To fgCriteria.Cols - 1
 
-            If IsDBNull(adcGoodCat(0)("SpecDesc" & CStr(i))) = True Or adcGoodCat(0)("SpecDesc" & CStr(i)) = False Then
+            If IsDBNull(adcGoodCat.Current("SpecDesc" & CStr(i))) = True Or adcGoodCat.Current("SpecDesc" & CStr(i)) = False Then
                 fgCriteria.ColHidden(i) = True
                 ' Spec column i of the criteria grid maps to column i + 3 of the result grid, so
                 ' spec 1 shows in result column 4.
@@ -37,7 +37,7 @@ Friend Class frmDetSpecSearch
 
     End Sub
 
-    Private Sub cboGoodCat_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub cboGoodCat_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboGoodCat.SelectedIndexChanged
         fillfgCriteria()
     End Sub
 
