@@ -526,3 +526,14 @@ END
 CLOSE Docs
 DEALLOCATE Docs
 GO
+-- The balance tree's books (frmDocument's right-click menu): the lines of the vouchers dated @FromDate..@ToDate on one general (@Tot),
+-- subsidiary (@Ast) or detail (@Det) account, -1 for the levels not asked, with their date, number, debit, credit and voucher description.
+CREATE FUNCTION dbo.A_fnBookList (@FromDate int, @ToDate int, @Tot int, @Ast int, @Det int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT D.strDocDate, V.TempDocNo, V.DebtPrice, V.CredPrice, D.DocDesc, V.FinancYear, V.DocDate
+FROM A_vwAccItems V INNER JOIN A_AccDocuments D ON D.FinancYear = V.FinancYear AND D.TempDocNo = V.TempDocNo
+WHERE V.DocDate BETWEEN @FromDate AND @ToDate AND (@Tot = -1 OR V.TotalAccCode = @Tot) AND (@Ast = -1 OR V.AstAccCode = @Ast) AND (@Det = -1 OR V.DetailAccCode = @Det)
+)
+GO

@@ -232,4 +232,37 @@ Public Class MaliJobs2Tests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode Like N'99810_' Delete From Good Where GoodCode Like N'99810_' Delete From GoodCategory Where CatCode = 9981" & If(Features = 0, " Delete From GoodCatFeature", "")))
         End Try
     End Sub
+
+    ' The balance tree's books: right-click on the line of 11301 / 1001 of 1405/03/10-11, its subsidiary book lists the two vouchers' lines with their totals,
+    ' its detail book the four lines of 1001; the voucher button opens the focused line's voucher.
+    <Fact>
+    Public Sub BalanceTreeListsTheBooks()
+        Vouchers(True)
+        Try
+            MaliJobsTests.FromRibbon("تراز درختي", Sub(F)
+                Dim D = CType(F, Mali.frmDocument)
+                D.SDocDate.Text = "1405/03/10" : D.EDocDate.Text = "1405/03/11"
+                Assert.Empty(MaliJobsTests.Yes(Sub() D._cmdAction_0.PerformClick()))
+                D.flxBalance.Row = Enumerable.Range(1, D.flxBalance.Rows - 1).Single(Function(R) D.flxBalance.TextMatrix(R, 2) = "11301" AndAlso D.flxBalance.TextMatrix(R, 4) = "1001")
+                Members.Invoke(D.flxBalance, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+                Assert.True(D.AstBook_.Enabled AndAlso D.AccBook_.Enabled)
+                Dim Book = Function() Enumerable.Range(1, D.flxBook.Rows - 1).Select(Function(R) String.Join(" ", Enumerable.Range(0, 7).Select(Function(C) D.flxBook.TextMatrix(R, C)))).ToArray()
+                Assert.Empty(MaliJobsTests.Yes(Sub() D.AstBook_.PerformClick()))
+                Assert.Equal({"1 1405/03/10 9971 8000000 0 فروش نسيه 1405", "2 1405/03/11 9972 0 3000000 وصول 1405"}, Book())
+                Assert.Equal({"11301", "3000000", "8000000"}, {D.flxResult.TextMatrix(0, 1), CStr(Val(D.flxResult.TextMatrix(1, 1).Replace(",", ""))), CStr(Val(D.flxResult.TextMatrix(2, 1).Replace(",", "")))})
+                Assert.Empty(MaliJobsTests.Yes(Sub() D.AccBook_.PerformClick()))
+                Assert.Equal(4, Book().Length)
+                D.flxBook.Row = 4
+                MaliJobsTests.Yes(Sub() D._cmdAction_2.PerformClick())
+                Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmDocumentRecodring")
+                Try
+                    Assert.Equal("9972", V.Controls.Find("TempDocNo", True).Single.Text)
+                Finally
+                    V.Close()
+                End Try
+            End Sub)
+        Finally
+            Vouchers(False)
+        End Try
+    End Sub
 End Class
