@@ -307,3 +307,280 @@ SELECT G.GoodCode, G.GoodName, G.CountUnit, G.CatCode, C.Spec1, C.Spec2, C.Spec3
     C.Spec11, C.Spec12, C.Spec13, C.Spec14, C.Spec15
 FROM Good G INNER JOIN GoodCompInfo C ON C.GoodCode = G.GoodCode
 GO
+-- 013 costing and vouchers
+-- Categories for the standard-rate screens' picker, "all" (-1) first (frmUpdateStandardFee).
+CREATE VIEW I_vwGoodCatCombo
+AS
+SELECT -1 AS catCode, N'همه طبقات' AS catName
+UNION ALL
+SELECT CatCode, CAST(CatCode AS nvarchar(10)) + N':' + CatName FROM GoodCategory
+GO
+-- Receipts/deliveries priced in full and still without their voucher (EstType 0: priced by the pricing run) (frmDocControl, warehouse vouchers).
+CREATE VIEW Ina_vuAdjustDocControl
+AS
+SELECT h.idRD, h.FinancYear, h.RDType, h.InvCode, i.InvName, h.RDNo, h.TypeNo, t.RecDlvTypeDsc, h.RDDate, h.StrDate, t.momOpCode, b.DocDesc,
+    0 AS EstType, N'قيمت گذاري' AS EstDesc, (SELECT MIN(g.CatCode) FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode WHERE d.idRD = h.idRD) AS CatCode
+FROM GoodRecDlvH h
+JOIN Inventory i ON i.InvCode = h.InvCode
+JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+LEFT JOIN BaseDoc b ON b.OpCode = t.momOpCode
+WHERE h.idEstDoc IS NULL AND ISNULL(t.PricingType, h.RDType) <> 0
+    AND EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD)
+    AND NOT EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD AND d.Price IS NULL)
+GO
+-- Issues the voucher of one priced receipt/delivery (frmDocControl): per category of its goods, the stock account (GoodCategory.AstCode,
+-- with the warehouse's detail account) against the category's counter account (DivAstCode, with the voucher's detail account);
+-- a receipt debits stock, a delivery credits it. @DateType 0: date of the last pricing run of its categories (else its own date),
+-- 1: its own date, 2: @DocDate. Refuses a voucher already issued, a line not priced, a category without accounts, a date outside the year.
+CREATE PROCEDURE INA_spDocControlDocGenWithiDRD @FinancYear nvarchar(4), @DateType smallint, @DocDate int, @SysCode smallint, @UserCode int, @idRD int
+AS
+BEGIN
+    DECLARE @RDType smallint, @Date int, @Desc nvarchar(500), @OpCode int, @Temp int, @idAutoDoc int, @Err nvarchar(250), @InvDetail int, @Detail int
+    SELECT @RDType = h.RDType, @Date = h.RDDate, @OpCode = t.momOpCode, @InvDetail = i.DetailCode, @Detail = h.DetailCode,
+        @Desc = t.RecDlvTypeDsc + N' شماره ' + CAST(h.RDNo AS nvarchar(10)) + N' ' + i.InvName,
+        @Err = CASE WHEN h.idEstDoc IS NOT NULL THEN N'سند اين رسيد/تحويل قبلا صادر شده است' END
+    FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo JOIN Inventory i ON i.InvCode = h.InvCode
+    WHERE h.idRD = @idRD AND h.FinancYear = @FinancYear
+    IF @RDType IS NULL SET @Err = N'رسيد/تحويل يافت نشد'
+    IF @Err IS NULL AND EXISTS (SELECT 1 FROM GoodRecDlv WHERE idRD = @idRD AND Price IS NULL) SET @Err = N'رسيد/تحويل قيمت گذاري نشده است'
+    IF @Err IS NULL AND EXISTS (SELECT 1 FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode LEFT JOIN GoodCategory c ON c.CatCode = g.CatCode
+        WHERE d.idRD = @idRD AND (c.AstCode IS NULL OR c.DivAstCode IS NULL)) SET @Err = N'حسابهاي طبقه كالا تعريف نشده است'
+    IF @DateType = 0 SELECT @Date = ISNULL(MAX(CalculateDate), @Date) FROM INA_CalculateHistory
+        WHERE FinancYear = @FinancYear AND CalculateDate >= @Date AND CatCode IN (SELECT g.CatCode FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode WHERE d.idRD = @idRD)
+    IF @DateType = 2 SET @Date = @DocDate
+    IF @Err IS NULL AND NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = @FinancYear AND @Date BETWEEN StartDate AND EndDate)
+        SET @Err = N'تاريخ سند در سال مالي نيست'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode, DocOpCode)
+    VALUES (@FinancYear, @Temp, @Desc, @Date, dbo.NtoD(@Date), 1, ISNULL(@SysCode, 3), @UserCode, @OpCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, DocOpCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @OpCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.AstCode, @InvDetail, @Desc + N' - ' + c.CatName,
+        CASE WHEN @RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, CASE WHEN @RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, d.InvCode, d.RDType, d.RDNo
+    FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.AstCode
+    WHERE d.idRD = @idRD GROUP BY c.CatName, c.AstCode, a.TotalAccCode, d.InvCode, d.RDType, d.RDNo
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.DivAstCode, @Detail, @Desc + N' - ' + c.CatName,
+        CASE WHEN @RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, CASE WHEN @RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, d.InvCode, d.RDType, d.RDNo
+    FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.DivAstCode
+    WHERE d.idRD = @idRD GROUP BY c.CatName, c.DivAstCode, a.TotalAccCode, d.InvCode, d.RDType, d.RDNo
+    UPDATE GoodRecDlvH SET idEstDoc = @idAutoDoc, AutoDocNo = @Temp WHERE idRD = @idRD
+    RETURN 0
+END
+GO
+-- Deletes a warehouse voucher by its id and frees the receipts/deliveries it was issued for (frmDocDeleteDev, frmDocDelete).
+CREATE PROCEDURE INA_spDeleteDocWithIdRD @idAutoDoc int
+AS
+BEGIN
+    EXEC A_spDeleteDoc NULL, NULL, @idAutoDoc
+    UPDATE GoodRecDlvH SET idEstDoc = NULL, AutoDocNo = NULL WHERE idEstDoc = @idAutoDoc
+END
+GO
+-- 013 period end
+-- Closings of warehouse operations: each up to a day number (frmInvClosing); a later closing may not go back before the last one.
+CREATE TABLE C_QueueCreateDate (
+    idCalc int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    endDate int NOT NULL,
+    InsertDate datetime NOT NULL DEFAULT GETDATE()
+)
+GO
+-- Stock and its value per warehouse and good at a closing (C_CreateInList).
+CREATE TABLE C_InList (
+    idCalc int NOT NULL,
+    InvCode smallint NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    Amount float NOT NULL,
+    Price float NULL,
+    PRIMARY KEY (idCalc, InvCode, GoodCode)
+)
+GO
+-- Closes every warehouse up to @EndDate: its open period (INA_LastState.CalcFDate, read by Tools.invaccend and RD_SpControl) starts the day after.
+CREATE PROCEDURE C_CreateQueueIds @financYear nvarchar(4), @EndDate int
+AS
+BEGIN
+    UPDATE INA_LastState SET CalcFDate = @EndDate + 1 WHERE CalcFDate <= @EndDate
+    INSERT INTO INA_LastState (InvCode, CalcFDate) SELECT InvCode, @EndDate + 1 FROM Inventory WHERE InvCode NOT IN (SELECT InvCode FROM INA_LastState)
+END
+GO
+-- Keeps each warehouse's stock and value per good up to @EndDate under the closing @idCalc (receipts add, deliveries take).
+CREATE PROCEDURE C_CreateInList @FinancYear nvarchar(4), @EndDate int, @idCalc int
+AS
+INSERT INTO C_InList (idCalc, InvCode, GoodCode, Amount, Price)
+SELECT @idCalc, InvCode, GoodCode, SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END)
+FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND RDDate <= @EndDate
+GROUP BY InvCode, GoodCode
+GO
+-- Carries a warehouse's stock at the end of @FinancYear into the next year (frmConvertFinance): a transfer delivery (type of class
+-- @RDClassCode) on the year's last day empties it, a transfer receipt on the next year's first day brings it in, per good and batch
+-- (and per detail account of the vouchers when @DetailFlag = 1), with its value when @PriceFlag = 1. @NewFlag and @DetailMode are
+-- the older caller's (SendFinance) and change nothing. Refuses a second transfer, a missing next year or transfer types.
+CREATE PROCEDURE I_spBLDGRDlvFin @FinancYear nvarchar(4), @InvCode int, @NewFlag smallint = 1, @DetailMode smallint = 0, @PriceFlag smallint = 1,
+    @DetailFlag smallint = 0, @RDClassCode smallint = 6, @UserCode int = NULL
+AS
+BEGIN
+    DECLARE @Next nvarchar(4), @EndDate int, @StartDate int, @DlvType smallint, @RecType smallint, @D int, @No int, @Id int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    SELECT @EndDate = EndDate FROM A_FinancYearInf WHERE FinancYear = @FinancYear
+    SELECT TOP 1 @Next = FinancYear, @StartDate = StartDate FROM A_FinancYearInf WHERE FinancYear > @FinancYear ORDER BY FinancYear
+    SELECT @DlvType = MIN(RecDlvType) FROM GoodRDType WHERE RDType = 2 AND RDClassCode = @RDClassCode
+    SELECT @RecType = MIN(RecDlvType) FROM GoodRDType WHERE RDType = 1 AND RDClassCode = @RDClassCode
+    IF @Next IS NULL
+    BEGIN
+        RAISERROR (N'سال مالي بعد تعريف نشده است', 16, 1)
+        RETURN -2
+    END
+    IF @DlvType IS NULL OR @RecType IS NULL
+    BEGIN
+        RAISERROR (N'نوع رسيد و تحويل انتقالي تعريف نشده است', 16, 1)
+        RETURN -2
+    END
+    IF EXISTS (SELECT 1 FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+        WHERE h.RDType = 2 AND h.FinancYear = @FinancYear AND h.InvCode = @InvCode AND t.RDClassCode = @RDClassCode)
+    BEGIN
+        RAISERROR (N'رسيد انتقالى قبلا ثبت شده است', 16, 1)
+        RETURN -2
+    END
+    CREATE TABLE #Fin (Id int IDENTITY(1,1), Detail int, GoodCode nvarchar(30), BatchNo int, BatchYear nvarchar(4), Amount float, Price float)
+    INSERT INTO #Fin (Detail, GoodCode, BatchNo, BatchYear, Amount, Price)
+    SELECT CASE WHEN @DetailFlag = 1 THEN ISNULL(DetailCode, -1) ELSE -1 END, GoodCode, BatchNo, BatchYear,
+        SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END)
+    FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND InvCode = @InvCode
+    GROUP BY CASE WHEN @DetailFlag = 1 THEN ISNULL(DetailCode, -1) ELSE -1 END, GoodCode, BatchNo, BatchYear
+    HAVING SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END) > 0
+    ORDER BY GoodCode, BatchNo
+    SELECT @D = MIN(Detail) FROM #Fin
+    WHILE @D IS NOT NULL
+    BEGIN
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @InvCode
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, DetailCode, UserCode)
+        VALUES (2, @FinancYear, @InvCode, @No, @DlvType, @EndDate, dbo.NtoD(@EndDate), N'انتقال موجودي به سال مالي ' + @Next, NULLIF(@D, -1), @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @InvCode AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear)
+        SELECT @Id, 2, @FinancYear, @InvCode, @No, Id - (SELECT MIN(Id) FROM #Fin WHERE Detail = @D) + 1, GoodCode, Amount,
+            CASE WHEN @PriceFlag = 1 THEN Price / Amount END, CASE WHEN @PriceFlag = 1 THEN ROUND(Price, 0) END, BatchNo, BatchYear
+        FROM #Fin WHERE Detail = @D
+        EXEC I_spDRInsert @Id
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Next AND InvCode = @InvCode
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, DetailCode, UserCode)
+        VALUES (1, @Next, @InvCode, @No, @RecType, @StartDate, dbo.NtoD(@StartDate), N'موجودي منتقل شده از سال مالي ' + @FinancYear, NULLIF(@D, -1), @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @Next AND InvCode = @InvCode AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear)
+        SELECT @Id, 1, @Next, @InvCode, @No, Id - (SELECT MIN(Id) FROM #Fin WHERE Detail = @D) + 1, GoodCode, Amount,
+            CASE WHEN @PriceFlag = 1 THEN Price / Amount END, CASE WHEN @PriceFlag = 1 THEN ROUND(Price, 0) END, BatchNo, ISNULL(BatchYear, @FinancYear)
+        FROM #Fin WHERE Detail = @D
+        EXEC I_spDRInsert @Id
+        SELECT @D = MIN(Detail) FROM #Fin WHERE Detail > @D
+    END
+    DROP TABLE #Fin
+    RETURN 0
+END
+GO
+-- Takes a warehouse's stock transfer back (frmConvertFinance): its transfer deliveries of @FinancYear and transfer receipts of the next year go, their stock with them.
+CREATE PROCEDURE I_spBLDGRDlvFinDel @FinancYear nvarchar(4), @InvCode int, @RDClassCode smallint = 6
+AS
+BEGIN
+    DECLARE @Y nvarchar(4), @T smallint, @N int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    WHILE EXISTS (SELECT 1 FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo WHERE h.InvCode = @InvCode AND t.RDClassCode = @RDClassCode
+        AND ((h.RDType = 2 AND h.FinancYear = @FinancYear) OR (h.RDType = 1 AND h.FinancYear = (SELECT MIN(FinancYear) FROM A_FinancYearInf WHERE FinancYear > @FinancYear))))
+    BEGIN
+        SELECT TOP 1 @Y = h.FinancYear, @T = h.RDType, @N = h.RDNo FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo WHERE h.InvCode = @InvCode AND t.RDClassCode = @RDClassCode
+            AND ((h.RDType = 2 AND h.FinancYear = @FinancYear) OR (h.RDType = 1 AND h.FinancYear = (SELECT MIN(FinancYear) FROM A_FinancYearInf WHERE FinancYear > @FinancYear)))
+        EXEC I_spDeleteRecDlv @Y, @T, @InvCode, @N
+    END
+END
+GO
+-- Lines of the warehouse vouchers (issued for receipts/deliveries: INA_spDocControlDocGenWithiDRD) with their loaded account and
+-- description kept beside them (frmUpdateDocument corrects accounts and descriptions).
+CREATE VIEW Ina_vuDocItemsBasedRD
+AS
+SELECT I.FinancYear, I.TempDocNo, I.AstAccCode, I.DetailAccCode, I.ArticleDesc, I.DebtPrice, I.CredPrice, I.InvCode,
+    CASE I.RDType WHEN 1 THEN N'رسيد' ELSE N'تحويل' END AS RdTypeDesc, I.RDNo, I.RDType, I.idRow AS IdRow, D.AlDocNo,
+    I.AstAccCode AS OldAstAccCode, I.ArticleDesc AS OldArticleDesc
+FROM A_AccDocItems I
+JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+WHERE I.RDNo IS NOT NULL AND I.idAutoDoc IN (SELECT idEstDoc FROM GoodRecDlvH)
+GO
+-- Discrepancy-fix vouchers of the warehouses: per run (BucketNo) of C_spAutoBadBucketDocGen its balance (BalanceId) and voucher (frmBucketDoc, frmDeleteFixDoc).
+CREATE TABLE C_InvFixDocs (
+    FinancYear nvarchar(4) NOT NULL,
+    BucketNo int NOT NULL,
+    BalanceId int NOT NULL,
+    IdAutoDoc int NULL,
+    TempDocNo int NULL,
+    LastRdDate int NULL,
+    PRIMARY KEY (FinancYear, BucketNo, BalanceId)
+)
+GO
+-- A fix taken back takes its voucher with it (frmDeleteFixDoc deletes the rows).
+CREATE TRIGGER C_trInvFixDocsDel ON C_InvFixDocs AFTER DELETE
+AS
+BEGIN
+    CREATE TABLE #FixDel (IdAutoDoc int, FinancYear nvarchar(4), TempDocNo int)
+    INSERT INTO #FixDel SELECT IdAutoDoc, FinancYear, TempDocNo FROM deleted
+    DELETE FROM A_AccDocItems WHERE idAutoDoc IN (SELECT IdAutoDoc FROM #FixDel)
+    DELETE FROM A_AccAutoDocId WHERE idAutoDoc IN (SELECT IdAutoDoc FROM #FixDel)
+    DELETE FROM A_AccDocuments WHERE EXISTS (SELECT 1 FROM #FixDel d WHERE d.FinancYear = A_AccDocuments.FinancYear AND d.TempDocNo = A_AccDocuments.TempDocNo)
+        AND NOT EXISTS (SELECT 1 FROM A_AccDocItems I WHERE I.FinancYear = A_AccDocuments.FinancYear AND I.TempDocNo = A_AccDocuments.TempDocNo)
+    DROP TABLE #FixDel
+END
+GO
+-- Posts on @DocDate a voucher for the overall discrepancy, up to @LastRdDate, between the priced stock of each category stock account
+-- (GoodCategory.AstCode) and that account's balance in the year's vouchers, where it is within @Tolerence (a larger one is left to be
+-- looked into): the stock account against the category's counter account (DivAstCode). Refuses when no discrepancy is within it.
+CREATE PROCEDURE C_spAutoBadBucketDocGen @SysCode smallint, @UserCode int, @Finance nvarchar(4), @DocDate int, @LastRdDate int, @Tolerence float
+AS
+BEGIN
+    DECLARE @Temp int, @idAutoDoc int, @Bucket int, @Desc nvarchar(500)
+    CREATE TABLE #Diff (AstCode int, DivAstCode int, Diff float)
+    INSERT INTO #Diff (AstCode, DivAstCode, Diff)
+    SELECT S.AstCode, S.DivAstCode, ROUND(S.Val - ISNULL((SELECT SUM(I.DebtPrice - I.CredPrice) FROM A_AccDocItems I JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+        WHERE I.FinancYear = @Finance AND I.AstAccCode = S.AstCode AND D.DocDate <= @LastRdDate), 0), 0)
+    FROM (SELECT c.AstCode, MIN(c.DivAstCode) AS DivAstCode, SUM(CASE v.RDType WHEN 1 THEN v.Price ELSE -v.Price END) AS Val
+        FROM GoodRecDlvV v JOIN Good g ON g.GoodCode = v.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+        WHERE v.FinancYear = @Finance AND v.RDDate <= @LastRdDate AND v.Price IS NOT NULL AND c.AstCode IS NOT NULL AND c.DivAstCode IS NOT NULL
+        GROUP BY c.AstCode) S
+    DELETE FROM #Diff WHERE Diff = 0 OR ABS(Diff) > @Tolerence
+    IF NOT EXISTS (SELECT 1 FROM #Diff)
+    BEGIN
+        DROP TABLE #Diff
+        RAISERROR (N'مغايرتي در محدوده مجاز يافت نشد', 16, 1)
+        RETURN -2
+    END
+    SELECT @Bucket = ISNULL(MAX(BucketNo), 0) + 1 FROM C_InvFixDocs WHERE FinancYear = @Finance
+    SET @Desc = N'رفع مغايرت كلي اسناد انبار تا تاريخ ' + dbo.NtoD(@LastRdDate)
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @Finance
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+    VALUES (@Finance, @Temp, @Desc, @DocDate, dbo.NtoD(@DocDate), 1, @SysCode, @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@DocDate, @UserCode, @SysCode, @Finance, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @Finance AND TempDocNo = @Temp
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @Finance, @Temp, @idAutoDoc, a.TotalAccCode, d.AstCode, @Desc, CASE WHEN d.Diff > 0 THEN d.Diff ELSE 0 END, CASE WHEN d.Diff < 0 THEN -d.Diff ELSE 0 END
+    FROM #Diff d LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.AstCode
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @Finance, @Temp, @idAutoDoc, a.TotalAccCode, d.DivAstCode, @Desc, CASE WHEN d.Diff < 0 THEN -d.Diff ELSE 0 END, CASE WHEN d.Diff > 0 THEN d.Diff ELSE 0 END
+    FROM #Diff d LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.DivAstCode
+    INSERT INTO C_InvFixDocs (FinancYear, BucketNo, BalanceId, IdAutoDoc, TempDocNo, LastRdDate) VALUES (@Finance, @Bucket, 1, @idAutoDoc, @Temp, @LastRdDate)
+    DROP TABLE #Diff
+    RETURN 0
+END
+GO
+-- Lines of receipts/deliveries whose warehouse voucher is issued, with the voucher (idAutoDoc, DocNo = TempDocNo); the pricing run
+-- (CalculateNumber, GP_UID) is not kept per line here (frmDocDeleteDev, frmDocDelete, frmCalcDelete).
+CREATE VIEW INA_vwGoodRDPriceDocDelFilter
+AS
+SELECT v.FinancYear, v.idRD AS IdRD, v.RD_UID, v.RDType, v.InvCode, i.InvName, v.RDNo, v.TypeNo, v.RecDlvTypeDsc, v.RDDate, v.StrDate, v.ItemRow,
+    v.GoodCode, v.GoodName, v.CountUnit, v.Amount, v.Fee, v.Price, g.CatCode, CAST(NULL AS int) AS CalculateNumber, CAST(NULL AS int) AS GP_UID,
+    v.idEstDoc AS idAutoDoc, v.AutoDocNo AS DocNo, v.AutoDocNo AS TempDocNo, d.DocOpCode
+FROM GoodRecDlvV v
+JOIN Inventory i ON i.InvCode = v.InvCode
+LEFT JOIN Good g ON g.GoodCode = v.GoodCode
+LEFT JOIN A_AccDocuments d ON d.FinancYear = v.FinancYear AND d.TempDocNo = v.AutoDocNo
+WHERE v.idEstDoc IS NOT NULL
+GO

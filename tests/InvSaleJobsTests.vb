@@ -14,7 +14,7 @@ Public Class InvSaleJobsTests
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
     End Function
 
-    ' As MainTests.FromRibbon, for a screen that speaks as it opens: returns what its opening showed.
+    ' As MainTests.FromRibbon, for a screen that speaks as it opens (or beside the dashboards the main window shows): returns what its opening showed.
     Private Shared Function Opened(ByVal Tab As String, ByVal Button As String, ByVal Check As Action(Of Form)) As List(Of String)
         Dim Shown As List(Of String) = Nothing
         Ui.Run(Sub()
@@ -25,7 +25,7 @@ Public Class InvSaleJobsTests
                        Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
                        Shown = Dialogs.Answering(Sub() Btn.PerformClick())
-                       Check(M.MdiChildren.Single)
+                       Check(M.MdiChildren.Last)
                    Finally
                        Dialogs.Answering(Sub() M.Close())
                    End Try
@@ -208,7 +208,7 @@ Public Class InvSaleJobsTests
     End Function
 
     ' The accounts tree (frmAccTree) grows one level at a time through its four dialogs: a subgroup under a group, a total
-    ' under it, a detail account under that and a sibling group; the subgroup is renamed; each shows in the rebuilt tree.
+    ' under it, a detail account under that and a sibling group; the subgroup is renamed; each shows in the rebuilt tree; a level with accounts is not deleted, the new group is.
     <Fact>
     Public Sub AccountTreeAddsEachLevelThroughItsDialog()
         Ui.Run(Sub()
@@ -244,10 +244,17 @@ Public Class InvSaleJobsTests
                                                                                                    End Sub))
                                  Assert.Equal("ساختار حسابها\ترازنامه اي \دارايي هاي جاري\بانكهاي داخلي\بانك ملي   9171\جاري شعبه مركزي   917101", T.TreeView1.Nodes.Find("Ast917101", True)(0).FullPath)
                                  Assert.Equal("R1", T.TreeView1.Nodes.Find("G97", True)(0).Parent.Name)
+                                 ' a level with accounts under it is not deleted; the new empty group is, once confirmed
+                                 Assert.Equal({"امکان حذف نمي باشد!"}, Picked(Of Form)(T, "SG917", T.mAccDel, Sub(D) D.Close()))
+                                 Dim N = T.TreeView1.Nodes.Find("G97", True)(0)
+                                 N.EnsureVisible()
+                                 Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+                                 Assert.Equal({"آيا مطمئن هستيد؟"}, Confirming(Sub() T.mAccDel.PerformClick()))
+                                 Assert.Empty(T.TreeView1.Nodes.Find("G97", True))
                              End Sub)
         Assert.Equal({"917 بانكهاي داخلي 1"}, Rows("Select SubGrpCode, SubGrpDesc, GrpCode From A_AccSubGroup Where SubGrpCode = 917"))
         Assert.Equal({"9171 917 917101 9171"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode, A.TotalAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 9171"))
-        Assert.Equal({"سرمايه گذاريها 1"}, Rows("Select GrpDesc, GrpType From A_AccGroup Where GrpCode = 97"))
+        Assert.Empty(Rows("Select GrpDesc From A_AccGroup Where GrpCode = 97"))
     End Sub
 
     ' Types a grid cell as a user does: starts its editor, writes, ends the edit.
@@ -350,8 +357,8 @@ Public Class InvSaleJobsTests
         Assert.Equal({"1001 1500 1405/03/01"}, Rows("Select F.GoodCode, F.Fee, F.strExecutivDate From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9175"))
     End Sub
 
-    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group, a second
-    ' save of the same group and good changes its price.
+    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group; the pair
+    ' found again by its codes shows that price, and saving a new one changes it.
     <Fact>
     Public Sub GroupPriceOfAGoodIsSavedThenChanged()
         Ui.Run(Sub()
@@ -370,6 +377,11 @@ Public Class InvSaleJobsTests
                                  Assert.Equal({"نرخ کالاراواردکنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                                  P.Fee.Text = "2500" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 ' the saved pair is found again by its codes and shows its price
+                                 P.cmdIns.PerformClick()
+                                 P.Groupcode.Text = "9176" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 Assert.Equal("2500", P.Fee.Text)
                                  P.Fee.Text = "2600" : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                              End Sub)
@@ -392,5 +404,180 @@ Public Class InvSaleJobsTests
                                  Assert.Equal({"پايان محاسبات"}, Dialogs.Answering(Sub() C(F, "m_save").PerformClick()))
                              End Sub)
         Ui.Run(Sub() Assert.Equal(CDbl(TestDb.Scalar(Lines)), CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'"))))
+    End Sub
+
+    ' Logical stock (frmLogicalStock): a good's stock less what open customer requests dated before the day promise out; a click
+    ' on its row opens its movements (frmDetaiLogicStock).
+    <Fact>
+    Public Sub LogicalStockDeductsOpenRequestsBeforeTheDay()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into BaseType (TypeNo, TypeDsc, LogicStock) Select 1805, N'درخواست مشتري', -1 Where Not Exists (Select 1 From BaseType Where TypeNo = 1805)" &
+                                   " Delete From GoodRDBase Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177 Delete From GRDBHeader Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177" &
+                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1805, N'1405', 9177, " & DateConvert.DtoN("1405/01/05") & ", N'1405/01/05', 9171, 1)" &
+                                   " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1805, N'1405', 9177, 1, N'1002', 4)")
+               End Sub)
+        MainTests.FromRibbon("انبار", "موجودي منطقي",
+                             Sub(F)
+                                 Dim L = C(F, "fgLogicalStock")
+                                 C(F, "TillDate").Text = "1405/01/06" : C(F, "LikeGoodCode").Text = "1002"
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "Command1").PerformClick()))
+                                 Assert.Equal(2, L.Rows)
+                                 Assert.Equal({"1002", "4"}, {L.TextMatrix(1, 1), L.TextMatrix(1, 5)})
+                                 Assert.Equal(Val(L.TextMatrix(1, 3)) - 4, Val(L.TextMatrix(1, 6)))
+                                 L.Select(1, 1)
+                                 Members.Invoke(L, "OnClick", EventArgs.Empty)
+                                 Dim D As Object = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmDetaiLogicStock")
+                                 Assert.Equal("مهره فولادي", C(D, "GoodName").Text)
+                                 D.Close()
+                             End Sub)
+    End Sub
+
+    ' Branch details (frmInvPer): a branch browsed to shows its details; a share that is no number is refused, a valid one saved.
+    <Fact>
+    Public Sub BranchDetailsAreBrowsedAndSaved()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917" &
+                                   " Insert Into Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SharePer, VisitorPer) Values (917, N'شعبه شرق', N'خيابان اول', 1001, 2, 0, 2, 1, 5, 2)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "اطلاعات تکمیلی شعب",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmInvPer)
+                                 P.adcInventory.MoveLastItem.PerformClick()
+                                 Assert.Equal("917 شعبه شرق 5", P.InvCode.Text & " " & P.InvName.Text & " " & P.txtSharePer.Text)
+                                 P.txtSharePer.Text = "ده" : P.txtTel.Text = "02133334444"
+                                 Assert.Equal({".درصد سهم شعبه صحیح را وارد كنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.txtSharePer.Text = "12"
+                                 Assert.Equal({"ثبت با موفقیت انجام شد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                             End Sub)
+        Assert.Equal({"12 2 02133334444"}, Rows("Select SharePer, VisitorPer, Tel From Inventory Where InvCode = 917"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917")) ' the login's branch list counts every branch
+    End Sub
+
+    ' Account search (frmAccSrch): the user walks down group, subgroup, total and detail account, and OK copies the detail
+    ' account's code to the clipboard; back returns to the level above.
+    <Fact>
+    Public Sub AccountSearchWalksDownToADetailAccountAndCopiesItsCode()
+        MainTests.FromRibbon("انبار", "انتخاب حساب",
+                             Sub(F)
+                                 Dim Src = C(F, "Adodc1")
+                                 Dim Pick = Sub(Code As Integer)
+                                                Src.Position = Src.Find("Code", Code)
+                                                C(F, "cmdNext").PerformClick()
+                                            End Sub
+                                 Pick(1) : Pick(11)
+                                 Assert.Equal({111, 113}, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))).Where(Function(X) X < 200).ToArray)
+                                 C(F, "cmdPrev").PerformClick()
+                                 Assert.Contains(11, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))))
+                                 Pick(11) : Pick(111)
+                                 Src.Position = Src.Find("Code", 11101)
+                                 C(F, "cmdOk").PerformClick()
+                                 Assert.Equal("11101", Clipboard.GetText)
+                             End Sub)
+    End Sub
+
+    ' Runs an action answering Yes to each question it asks (Mono draws a message box as a form with its buttons); returns the texts shown.
+    Private Shared Function Confirming(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Ui.Run(Sub()
+                   Dim Tm As New Timer With {.Interval = 300}
+                   AddHandler Tm.Tick, Sub()
+                                           For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                               If F.GetType.Name.Contains("MessageBox") Then
+                                                   Dim Fld = F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                   Texts.Add(If(Fld Is Nothing, F.Text, CStr(Fld.GetValue(F))))
+                                                   Dim Yes = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes")
+                                                   If Yes Is Nothing Then F.Close() Else Yes.PerformClick()
+                                               End If
+                                           Next
+                                       End Sub
+                   Tm.Start()
+                   Try
+                       Act()
+                   Finally
+                       Tm.Dispose()
+                   End Try
+               End Sub)
+        Return Texts
+    End Function
+
+    ' Dashboards (frmManDashboard): the system's dashboards are listed; a renamed one is saved once confirmed, and a deleted one
+    ' leaves the list.
+    <Fact>
+    Public Sub DashboardIsRenamedThenDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Z_Dashboards Where ReportId = 9171" &
+                                   " Insert Into Z_Dashboards (ReportId, DashboardName, SysCode, OrderNo, Query, Dashboard) Values (9171, N'فروش روزانه', " & Pub1.objConnect.SystemCode & ", 1, N'Select 1', N'<Dashboard />')")
+               End Sub)
+        Opened("انبار", "داشبوردها",
+                             Sub(F)
+                                 Dim G = C(F, "grdManDashboards")
+                                 Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.TextMatrix(I, 1) = "9171")
+                                 Typed(G, R, 2, "فروش ماهانه")
+                                 G.Select(R, 2)
+                                 Assert.Contains("وضعیت ذخیره شد", Confirming(Sub() C(F, "cmdIns").PerformClick()))
+                                 Assert.Equal({"فروش ماهانه <Dashboard />"}, Rows("Select DashboardName, Dashboard From Z_Dashboards Where ReportId = 9171"))
+                                 R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.TextMatrix(I, 1) = "9171")
+                                 G.Select(R, 1)
+                                 Assert.Contains("حذف ردیف انچام شد ", Confirming(Sub() C(F, "cmdDel").PerformClick()))
+                                 Assert.DoesNotContain("9171", Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))))
+                             End Sub)
+        Assert.Empty(Rows("Select ReportId From Z_Dashboards Where ReportId = 9171"))
+    End Sub
+
+    ' Account definition (frmAccDefinition): the balance-sheet groups and the first group's subgroups show as buttons and its
+    ' totals in the grid; a total added to the subgroup and a detail account added to that total show in the grids.
+    <Fact>
+    Public Sub AccountDefinitionAddsATotalAndItsDetailAccount()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 119001 Delete From A_TotalAccIdent Where TotalAccCode = 1190")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmAccDefinition)
+                                 Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+                                 Assert.Equal("دارايي هاي جاري 11", D.cmdSubGroup(0).Text & " " & D.cmdSubGroup(0).Tag)
+                                 Dim Totals = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).Select(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0))).ToList
+                                 Assert.Contains("111", Totals())
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                                       T.txtTotalAccCode.Text = "1190" : T.txtTotalAccDesc.Text = "پيش پرداختها"
+                                                                                                                       T.cmdSave.PerformClick()
+                                                                                                                   End Sub))
+                                 Dim R = Totals().IndexOf("1190") + 1
+                                 Assert.True(R > 0)
+                                 D.fgAccTotal.Select(R, 0)
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                                     A.txtAstAccCode.Text = "119001" : A.txtAstAccDesc.Text = "پيش پرداخت خريد"
+                                                                                                                     A.cmdSave.PerformClick()
+                                                                                                                 End Sub))
+                                 Assert.Equal("119001", D.fgAccDetails.get_TextMatrix(1, 0))
+                             End Sub)
+        Assert.Equal({"1190 11 119001"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 1190"))
+    End Sub
+
+    ' Stock differences (frmDiffrenceStock): for warehouse 1 it lists the goods whose kept stock differs from their receipts less deliveries.
+    <Fact>
+    Public Sub StockDifferencesListTheGoodsWhoseStockDiffersFromTheirLines()
+        Dim InOut As Double
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim Y = Pub1.objYear.Financyear
+                   SQLLib.ExecuteX("Delete From GoodRecDlv Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178 Delete From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9178, 101, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, FinancYear, 1, 9178, 1, N'1002', 3 From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178")
+                   SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
+                   SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
+                   InOut = CDbl(TestDb.Scalar("Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'" & Pub1.objYear.Financyear & "' And H.InvCode = 1 And D.GoodCode = N'1002'"))
+               End Sub)
+        MainTests.FromRibbon("انبار", "ليست مغايرت  موجودي فيزيکي طبق  برنامه و مجموع  وارده و صادره",
+                             Sub(F)
+                                 Dim G = C(F, "fgList")
+                                 C(F, "Inv").SelectedValue = CShort(1)
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "okbut").PerformClick()))
+                                 Assert.Equal({"1002 " & (InOut + 7) & " " & InOut & " 7"}, Enumerable.Range(1, G.Rows - 1).Select(Function(I) String.Join(" ", Enumerable.Range(1, 4).Select(Function(K) G.TextMatrix(I, K)))).ToArray)
+                             End Sub)
     End Sub
 End Class

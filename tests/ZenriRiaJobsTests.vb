@@ -5,14 +5,15 @@ Imports ZenriRia.DistributionSystem.Sales
 
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
-    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders or invoices left. Settlement type 1 offered to orders (014's type groups).
+    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups).
     Private Shared Sub Parties()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 = 9401)" &
                                    " Delete From Fact Where DetailCode1 = 9401 Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 = 9401" &
-                                   " Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where DetailCode = 9401) Delete From GoodRecDlvH Where DetailCode = 9401" &
+                                   " Delete From S_ProhibitGoodRet Where GoodCode In (N'Z9401', N'Z9402') Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 94) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (94, N'مشتريان پخش', 2)" &
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
@@ -21,7 +22,8 @@ Public Class ZenriRiaJobsTests
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)" &
                                    " If Not Exists (Select 1 From TypeGroups Where TGCode = 1) Insert Into TypeGroups (TGCode, TGName) Values (1, N'نقدي')" &
-                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)")
+                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)" &
+                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 2 And TypeNo = 1810) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (2, 1810, 1)")
                End Sub)
     End Sub
 
@@ -80,11 +82,11 @@ Public Class ZenriRiaJobsTests
                 NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})
                 Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
                 Dialogs.Answering(Sub() Click(M, "radMenuItem1"))
-                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Dialogs.Answering(Sub() Click(M, "radMenuItem7"))
                 Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
                 Dialogs.Answering(Sub() Click(M, "radMenuRetMain"))
-                Ok.Row = Enumerable.Range(0, Ok.RowCount).Single(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                Ok.Row = Enumerable.Range(0, Ok.RowCount).Single(Function(I) Convert.ToString(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Ok.CurrentRow.Cells(1).Value = True
                 Dialogs.Answering(Sub() Click(M, "radMenuItem13"))
             End Sub)
@@ -100,6 +102,8 @@ Public Class ZenriRiaJobsTests
             Sub(F)
                 Dim G = CType(Members.Field(F, "gridBasket"), Janus.Windows.GridEX.GridEX)
                 CType(Members.Field(F, "ucCustomer"), UCSelector).ID = "9401"
+                CType(Members.Field(F, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(F, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
                 Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(F, "radMenuItem1"), ToolStripItem).PerformClick()))
                 Assert.Equal({No & " 9401 9402 7000"}, Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", {"FactNo", "DetailCode1", "DetailCode2", "Total"}.Select(Function(C) G.GetRow(I).Cells(C).Value))).ToArray)
                 G.Row = 0
@@ -188,11 +192,162 @@ Public Class ZenriRiaJobsTests
                 NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})
                 Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
                 Dialogs.Answering(Sub() Click(M, "radMenuItem1"))
-                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
                 Dialogs.Answering(Sub() Click(M, "radMenuItem7"))
                 Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
                 Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(M, "radMenuRetMain"), ToolStripMenuItem).DropDownItems(0).PerformClick()))
-                Assert.Equal({"مانده مشتری با این سفارش از اعتبار او بیشتر است"}, Enumerable.Range(0, Ok.RowCount).Where(Function(I) CStr(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401").Select(Function(I) CStr(Ok.GetRow(I).Cells("ErrorDesc").Value)))
+                Assert.Equal({"مانده مشتری با این سفارش از اعتبار او بیشتر است"}, Enumerable.Range(0, Ok.RowCount).Where(Function(I) Convert.ToString(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401").Select(Function(I) CStr(Ok.GetRow(I).Cells("ErrorDesc").Value)))
             End Sub)
     End Sub
+
+    ' مديريت فروش, invoices tab (the invoice's goods delivered with it): the invoice ticked and "چاپ A4 / فاکتور فروش" previews its two copies (016)
+    ' with each line, its QR code and 7000 in all. (Its print, which counts the print on the invoice (010), needs a printer.)
+    <Fact>
+    Public Sub A4InvoicePreviewsEachLineWithItsQrCode()
+        Parties()
+        Dim No = Invoiced()
+        Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                CType(Members.Field(M, "ucCustomerFact"), UCSelector).ID = "9401"
+                CType(Members.Field(M, "jalnetixCalendar3"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(M, "jalnetixCalendar4"), JALNETIXCalendar).TextDate = Pub1.curDate
+                Assert.Empty(Dialogs.Answering(Sub() Click(M, "radMenuItem16")))
+                Dim G = CType(Members.Field(M, "gridFact"), Janus.Windows.GridEX.GridEX)
+                G.Row = 0
+                G.GetRow(0).IsChecked = True
+                Assert.Empty(Dialogs.Answering(Sub() Click(M, "radMenuItem26")))
+                Dim V = Application.OpenForms.Cast(Of Form).Last
+                Dim Cells = V.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells.Cast(Of DataGridViewCell).Select(Function(C) CStr(C.Value)).ToArray).ToList
+                Dim Head = Cells.First(Function(R) R.Contains("GoodCode"))
+                Dim Lines = Cells.Where(Function(R) R(Array.IndexOf(Head, "GoodCode")) Like "Z940#").ToList
+                Assert.Equal({"Z9401 3", "Z9402 2", "Z9401 3", "Z9402 2"}, Lines.Select(Function(R) R(Array.IndexOf(Head, "GoodCode")) & " " & R(Array.IndexOf(Head, "Amount"))))
+                Assert.All(Lines, Sub(R) Assert.Equal("System.Drawing.Bitmap", R(Array.IndexOf(Head, "QRcode"))))
+                Assert.All(Lines, Sub(R) Assert.Equal("7,000", R(Array.IndexOf(Head, "FactPrice"))))
+                V.Close()
+            End Sub)
+    End Sub
+
+    ' مدیریت فاکتورهای برگشتی, new: of the invoice picked by centre and customer, 4 x Z9401 is refused (3 sold), 1 x Z9401 is taken back: a return
+    ' invoice (13) of 1 x 1000 with its receipt (1810) of the good, listed against the invoice; deleting it leaves nothing of it.
+    <Fact>
+    Public Sub PartOfAnInvoiceIsReturnedAndTheReturnDeleted()
+        Parties()
+        Dim No = Invoiced()
+        Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
+                        CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
+                        Dim C = CType(Members.Field(E, "cmbFact"), ComboBox)
+                        Assert.Equal(1, C.Items.Count)
+                        Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
+                        Dim Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                        G.GetRow(Row).Cells("RetQty").Value = 4
+                        Assert.Equal({"تعداد برگشتی نباید از تعداد قابل برگشت بیشتر باشد"}, Dialogs.Answering(Sub() Click(E, "btnCheck")))
+                        G.GetRow(Row).Cells("RetQty").Value = 1
+                        Assert.Empty(Dialogs.Answering(Sub() Click(E, "btnCheck")))
+                        Dialogs.Answering(Of FrmConfirmFactReturn)(Sub() Click(E, "btnOk"), Sub(F) Dialogs.Answering(Sub() Click(F, "btnOk")))
+                    End Sub)
+                Dim L = CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"9401 " & No & " 1000"}, Enumerable.Range(0, L.RowCount).Select(Function(I) String.Format("{0} {1} {2}", L.GetRow(I).Cells("DetailCode1").Value, L.GetRow(I).Cells("BaseFactNo").Value, L.GetRow(I).Cells("Total").Value)))
+            End Sub)
+        Assert.Equal({"Z9401 1 1000"}, Rows("Select i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 13 And f.DetailCode1 = 9401"))
+        Assert.Equal({"1 1810 Z9401 1"}, Rows("Select h.RDType, h.TypeNo, d.GoodCode, d.Amount From GoodRecDlvH h Join GoodRecDlv d On d.idRD = h.idRD Where h.FactType = 13 And h.DetailCode = 9401"))
+        Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Sub() Click(H, "radMenuItem1"))
+                CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX).Row = 0
+                Assert.Equal({"آیا برای حذف برگشتی مطمئن هستید؟"}, Dialogs.Answering(Sub() Click(H, "radMenuItem4")))
+            End Sub)
+        Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401 Union All Select 1 From GoodRecDlvH Where FactType = 13 And DetailCode = 9401"))
+    End Sub
+
+    ' گزارش عملکرد ویزیتورها over the working day: visitor 9402's row holds his invoice of 5 goods for 7000 and no return.
+    <Fact>
+    Public Sub VisitorReportSumsTheInvoiceOfTheVisitor()
+        Parties()
+        Invoiced()
+        Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesVisitor)("گزارش عملکرد ویزیتورها",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                Assert.Empty(Dialogs.Answering(Sub() Click(R, "btnOk")))
+                Dim G = CType(Members.Field(R, "gridVisitor"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"1 5 7000 0"}, Enumerable.Range(0, G.RowCount).Where(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode2").Value) = "9402").
+                             Select(Function(I) String.Join(" ", {"CountFact", "SumAmount", "SumPrice", "RetPrice"}.Select(Function(C) CDbl(G.GetRow(I).Cells(C).Value)))))
+            End Sub)
+    End Sub
+
+    ' 001 ساخت دیسک کلر (دريافت و پرداخت): a date picked for its "to" box is spelt out in words on the box (001's number-to-words).
+    <Fact>
+    Public Sub ClearingDiskDateIsSpeltInWords()
+        MainTests.FromRibbon("دريافت و پرداخت", "ساخت دیسک کلر",
+            Sub(F)
+                Dim C = CType(Members.Field(F, "txtToDate"), AcountExplorer.IDMCalendar)
+                Dim T = CType(Members.Field(C, "toolTip1"), ToolTip)
+                Dim Said = New List(Of String)
+                For Each D In {({1405, 9, 24}), ({1403, 1, 13}), ({1399, 12, 30})}
+                    C.CurrentDateTime = New Globalization.PersianCalendar().ToDateTime(D(0), D(1), D(2), 0, 0, 0, 0)
+                    Said.Add(C.TextDate & " " & T.GetToolTip(CType(Members.Field(C, "lblDayText"), Control)))
+                Next
+                Assert.Equal({"1405/09/24 سه شنبه : بیست و چهارم آذر ماه یک هزار و چهارصد و پنج", "1403/01/13 دوشنبه : سیزدهم فروردین ماه یک هزار و چهارصد و سه",
+                              "1399/12/30 شنبه : سیم اسفند ماه یک هزار و سیصد و نود و نه"}, Said)
+            End Sub)
+    End Sub
+
+    ' مدیریت ممنوعیت دریافت جایزه: customer 9401 listed, his link "ثبت ممنوعیت دریافت جایزه" clicked bars him from prizes; a second click is refused.
+    <Fact>
+    Public Sub CustomerIsBarredFromPrizesOnce()
+        Parties()
+        Screen(Of ZenriRia.DistributionSystem.Customer.FrmDenyAssignPromotionToCustomer)("مدیریت ممنوعیت دریافت جایزه",
+            Sub(D)
+                CType(Members.Field(D, "ucCustomer"), UCSelector).ID = "9401"
+                Assert.Empty(Dialogs.Answering(Sub() Click(D, "btnOk")))
+                Dim G = CType(Members.Field(D, "gridBatch"), Janus.Windows.GridEX.GridEX)
+                Dim Link = New DataGridViewCellEventArgs(G.Columns("Op").Index, 0)
+                G.Row = 0
+                Assert.Equal({"آیا برای ممنوعیت مشتری انتخابی مطمئن هستید؟"}, Dialogs.Answering(Sub() Members.Invoke(G, "OnCellContentClick", Link)))
+                Assert.Equal({"آیا برای ممنوعیت مشتری انتخابی مطمئن هستید؟", "این مشتری هم اکنون از دریافت جایزه ممنوع است"}, Dialogs.Answering(Sub() Members.Invoke(G, "OnCellContentClick", Link)))
+            End Sub)
+        Assert.Equal({"9401 1"}, Rows("Select CustomerID, OpStatus From S_CustomerDenyToPromotion Where CustomerID = 9401"))
+    End Sub
+
+    ' مدیریت ممنوعیت برگشت کالا, new: Z9401 may not be taken back from centre 1; a return of it from 9401's invoice is refused at saving, with nothing saved.
+    <Fact>
+    Public Sub ReturnOfABannedGoodIsRefused()
+        Parties()
+        Invoiced()
+        Screen(Of FrmProhibitGoodRetHeader)("مدیریت ممنوعیت برگشت کالا",
+            Sub(H)
+                Dialogs.Answering(Of FrmProhibitGoodRetEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(D)
+                        Boxes(D).Single.SelectedValue = 3
+                        Pick(Btn(D, "انتخاب مشمولین"), "1")
+                        Pick(Btn(D, "انتخاب کالا"), "Z9401")
+                        Btn(D, "ثبت").PerformClick()
+                    End Sub)
+            End Sub)
+        Dim Msgs As List(Of String) = Nothing
+        Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
+                        CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
+                        Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
+                        G.GetRow(Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")).Cells("RetQty").Value = 1
+                        Dialogs.Answering(Sub() Click(E, "btnCheck"))
+                        Msgs = Dialogs.Answering(Sub() Click(E, "btnOk"))
+                        E.Close()
+                    End Sub)
+            End Sub)
+        Assert.Equal({"کالای ممنوع برای مرجوعی موجود می باشد لطفا کالاهای ممنوع مشاهده و از لیست مرجوعی ها حدف گردد. "}, Msgs)
+        Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401"))
+    End Sub
+
+    ' The combo boxes on a form built in code (the return-ban entry keeps its own in its base class).
+    Private Shared Function Boxes(ByVal C As Control) As IEnumerable(Of ComboBox)
+        Return If(TypeOf C Is ComboBox, {CType(C, ComboBox)}, C.Controls.Cast(Of Control).SelectMany(Function(X) Boxes(X)))
+    End Function
 End Class
