@@ -691,3 +691,35 @@ INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'Gift3', 1, N'�
 INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'CostAmount', 1, N'بازخريد سنوات')
 INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'RVacPrice', 1, N'ذخيره مرخصي')
 GO
+-- Tax disk (frmMakeMaliatDisk), comma files for the tax office's program, no header line. QR91_03: the month's staff whose national ID
+-- (10 digits), birth or issue place, birth date, father's name, education or employment date is missing; Pname is the person's name.
+CREATE VIEW QR91_03 AS
+SELECT F.Yeeaar AS [Year], F.Moonth AS [Month], P.Pcode, ISNULL(P.Fname, '') + ' ' + ISNULL(P.Lname, '') AS Pname
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE LEN(ISNULL(P.NationalID, '')) <> 10 OR ISNULL(P.BPlace, '') = '' OR ISNULL(P.IdPlace, '') = '' OR ISNULL(P.BDatestr, '') = ''
+   OR ISNULL(P.Pname, '') = '' OR P.idGradCode IS NULL OR ISNULL(P.EmployDatestr, '') = ''
+GO
+-- WP.TXT: the month's staff: national ID, name, surname, father's name, ID number, birth date and place, issue place, education, employment date, code.
+CREATE PROCEDURE QR94_01 @Yeeaar int, @Moonth int
+AS
+SELECT P.NationalID, P.Fname, P.Lname, P.Pname, ISNULL(P.IdNo, '') AS IdNo, P.BDatestr, P.BPlace, P.IdPlace, ISNULL(G.BaseDesc, '') AS Education, P.EmployDatestr, P.Pcode
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode LEFT JOIN P_Base G ON G.idBase = P.idGradCode
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth ORDER BY P.Pcode
+GO
+-- WH<yyyymm>.TXT: one line a payslip: national ID, year, month, days, fixed pay, overtime (over, night, Friday), other pay, gross, insurance, taxable income, tax.
+CREATE PROCEDURE QR91_02 @Yeeaar int, @Moonth int
+AS
+SELECT P.NationalID, F.Yeeaar, F.Moonth, ISNULL(F.WorkDays, 0) AS WorkDays, ISNULL(F.WorkPay, 0) AS WorkPay,
+       ISNULL(F.OverPay, 0) + ISNULL(F.NightPay, 0) + ISNULL(F.FridayPay, 0) AS OverPay, ISNULL(F.NCIn, 0) AS NCIn, ISNULL(F.GrossPay, 0) AS GrossPay,
+       ISNULL(F.EmpIns, 0) AS EmpIns, ISNULL(F.TaxIncome, 0) AS TaxIncome, ISNULL(F.Tax, 0) AS Tax
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth ORDER BY F.Pcode
+GO
+-- WK<yyyymm>.TXT: the month's summary line: year, month, staff count, gross, taxable income and tax totals, then the payment as typed
+-- (bank as its list position, voucher date, account, bank branch, cheque serial and date, currency kind, payment way).
+CREATE PROCEDURE QR91_05 @Yeeaar int, @Moonth int, @Bank int, @DocDate nvarchar(10), @Account nvarchar(40), @Branch nvarchar(40), @CheqSerial nvarchar(40), @CheqDate nvarchar(10), @PayKind int, @PayType int
+AS
+SELECT @Yeeaar AS Yeeaar, @Moonth AS Moonth, COUNT(*) AS Num, SUM(ISNULL(F.GrossPay, 0)) AS GrossPay, SUM(ISNULL(F.TaxIncome, 0)) AS TaxIncome, SUM(ISNULL(F.Tax, 0)) AS Tax,
+       @Bank AS Bank, @DocDate AS DocDate, @Account AS Account, @Branch AS Branch, @CheqSerial AS CheqSerial, @CheqDate AS CheqDate, @PayKind AS PayKind, @PayType AS PayType
+FROM P_Fish F WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth
+GO

@@ -21,4 +21,61 @@ Public Class SalaryJobs2Tests
                                                          Assert.Equal({100000000.0, 5000000, 105000000}, {Val(G.get_TextMatrix(1, 7)), Val(G.get_TextMatrix(1, 8)), Val(G.get_TextMatrix(1, 9))})
                                                      End Sub)
     End Sub
+    ' The month's two payslips (1405/9) of TwoEmployees' staff, with the identity data the tax and insurance disks read, as the personnel file stores it.
+    Private Shared Sub TwoPayslips()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 9 Delete From P_Base Where BaseType = 7 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (7, 9951, N'ليسانس') " &
+            "Update P_Personel Set Pname = N'حسن', IdNo = N'12', BPlace = N'تهران', IdPlace = N'تهران', BDatestr = N'1370/01/01', EmployDatestr = N'1400/01/01', InsurNo = N'111', JobInit = N'2411', NationalID = N'001234567' + Cast(Pcode - 9950 As nvarchar(1)), " &
+            "idGradCode = (Select idBase From P_Base Where BaseType = 7 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+            "Insert Into P_Fish (Yeeaar, Moonth, Pcode, InsurBranch, WorkDays, FixSalary, WorkPay, OverPay, NightPay, FridayPay, NCIn, GrossPay, InsIncome, EmpIns, BossIns, IdelIns, TaxIncome, Tax, NetPay) Values (1405, 9, 9951, 1, 30, 100000000, 100000000, 0, 0, 0, 0, 100000000, 100000000, 7000000, 20000000, 3000000, 93000000, 4300000, 88700000) " &
+            "Insert Into P_Fish (Yeeaar, Moonth, Pcode, InsurBranch, WorkDays, FixSalary, WorkPay, OverPay, NightPay, FridayPay, NCIn, GrossPay, InsIncome, EmpIns, BossIns, IdelIns, TaxIncome, Tax, NetPay) Values (1405, 9, 9952, 1, 15, 60000000, 30000000, 0, 0, 0, 0, 30000000, 30000000, 2100000, 6000000, 900000, 27900000, 0, 27900000)")
+    End Sub
+
+    ' The tax disk refuses a month whose staff lack a national ID (listed in frmOrderTest); once given, it writes the staff (WP), the payslips (WH) and
+    ' the summary with the payment typed (WK) into the folder the user picks.
+    <Fact>
+    Public Sub TaxDiskWritesTheStaffPayslipsAndSummary()
+        TwoPayslips()
+        SQLLib.ExecuteX("Update P_Personel Set NationalID = N'123' Where Pcode = 9952")
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "taxDisk" & Process.GetCurrentProcess.Id)
+        IO.Directory.CreateDirectory(Dir)
+        Try
+            Dim Listed As New List(Of String)
+            Dim Texts = OnScreen("حقوق و دستمزد", "ساخت دیسک مالیات", Sub(F)
+                                                                      CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 8
+                                                                      CType(Box(F, "cmbTaxBank"), ComboBox).SelectedIndex = 2
+                                                                      CType(Box(F, "CmbTaxPay"), ComboBox).SelectedIndex = 0
+                                                                      CType(Box(F, "CmbTaxPayType"), ComboBox).SelectedIndex = 2
+                                                                      Box(F, "txtaccount").Text = "1234"
+                                                                      Box(F, "txtshobeh").Text = "مركزي"
+                                                                      Box(F, "txtCheqSerial").Text = "5566"
+                                                                      Box(F, "txtcheqDate").Text = "1405/09/30"
+                                                                      CType(Members.Field(F, "_FolderBrowserDialogTextDBF"), FolderBrowserDialog).SelectedPath = Dir
+                                                                      Dim Answer = Sub(D As Form)
+                                                                                       If D.GetType.Name = "frmOrderTest" Then
+                                                                                           Dim G = CType(Box(D, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                                           Listed.Add(G.get_TextMatrix(1, 1) & " " & G.get_TextMatrix(1, 2))
+                                                                                       ElseIf D.GetType.Name <> "FrmDiskinf" Then
+                                                                                           D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+                                                                                           Exit Sub
+                                                                                       End If
+                                                                                       D.Close()
+                                                                                   End Sub
+                                                                      Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                      Assert.False(IO.File.Exists(IO.Path.Combine(Dir, "WP.TXT")))
+                                                                      SQLLib.ExecuteX("Update P_Personel Set NationalID = N'0012345672' Where Pcode = 9952")
+                                                                      Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                  End Sub)
+            Assert.Equal({"9952 مريم احمدي"}, Listed.ToArray)
+            Assert.Contains(Texts, Function(T) T.StartsWith("کدملی یا محل تولد"))
+            Assert.Equal({"0012345671,علي,رضايي,حسن,12,1370/01/01,تهران,تهران,ليسانس,1400/01/01,9951", "0012345672,مريم,احمدي,حسن,12,1370/01/01,تهران,تهران,ليسانس,1400/01/01,9952"},
+                         IO.File.ReadAllLines(IO.Path.Combine(Dir, "WP.TXT")))
+            Assert.Equal({"0012345671,1405,9,30,100000000,0,0,100000000,7000000,93000000,4300000", "0012345672,1405,9,15,30000000,0,0,30000000,2100000,27900000,0"},
+                         IO.File.ReadAllLines(IO.Path.Combine(Dir, "WH140509.TXT")))
+            Assert.Equal({"1405,9,2,130000000,120900000,4300000,3," & Pub1.curDate & ",1234,مركزي,5566,1405/09/30,1,3"}, IO.File.ReadAllLines(IO.Path.Combine(Dir, "WK140509.TXT")))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 9")
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
 End Class
