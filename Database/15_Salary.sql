@@ -723,3 +723,38 @@ SELECT @Yeeaar AS Yeeaar, @Moonth AS Moonth, COUNT(*) AS Num, SUM(ISNULL(F.Gross
        @Bank AS Bank, @DocDate AS DocDate, @Account AS Account, @Branch AS Branch, @CheqSerial AS CheqSerial, @CheqDate AS CheqDate, @PayKind AS PayKind, @PayType AS PayType
 FROM P_Fish F WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth
 GO
+-- Insurance disk (frmMakeInsDisk). QR60_01: the month's staff whose insurance number, insurance job code or national ID (10 digits) is missing.
+CREATE VIEW QR60_01 AS
+SELECT F.Yeeaar, F.Moonth, F.InsurBranch, P.Pcode, P.Fname, P.Lname, P.InsurNo, P.JobInit, P.NationalID
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE ISNULL(P.InsurNo, '') = '' OR ISNULL(P.JobInit, '') = '' OR LEN(ISNULL(P.NationalID, '')) <> 10
+GO
+-- The insured file (DSKWOR): one row a payslip of the branch, in the insurance organisation's field names: workshop, year, month, list,
+-- insurance number, names, identity, sex, nationality, job, start date within the month, days, daily and monthly wage, insured benefits,
+-- insured pay, total pay, the employee's share, job code and national ID.
+CREATE PROCEDURE QR80_01 @Yeeaar int, @Moonth int, @Branch int
+AS
+SELECT ISNULL(B.WorkCode, '') AS DSW_ID, @Yeeaar % 100 AS DSW_YY, @Moonth AS DSW_MM, '01' AS DSW_LISTNO, ISNULL(P.InsurNo, '') AS DSW_ID1,
+       ISNULL(P.Fname, '') AS DSW_FNAME, ISNULL(P.Lname, '') AS DSW_LNAME, ISNULL(P.Pname, '') AS DSW_DNAME, ISNULL(P.IdNo, '') AS DSW_IDNO, ISNULL(P.IdPlace, '') AS DSW_IDPLC,
+       '' AS DSW_IDATE, ISNULL(P.BDatestr, '') AS DSW_BDATE, CASE P.Sex WHEN 1 THEN N'زن' ELSE N'مرد' END AS DSW_SEX, ISNULL(P.Nation, N'ايراني') AS DSW_NAT,
+       ISNULL(J.BJob_Desc, '') AS DSW_OCP,
+       CASE WHEN LEFT(ISNULL(P.EmployDatestr, ''), 7) = CAST(@Yeeaar AS varchar(4)) + '/' + RIGHT('0' + CAST(@Moonth AS varchar(2)), 2) THEN P.EmployDatestr ELSE '' END AS DSW_SDATE, '' AS DSW_EDATE,
+       ISNULL(F.WorkDays, 0) AS DSW_DD, ROUND(ISNULL(F.FixSalary, 0) / 30, 0) AS DSW_ROOZ, ISNULL(F.WorkPay, 0) AS DSW_MAH,
+       ISNULL(F.InsIncome, 0) - ISNULL(F.WorkPay, 0) AS DSW_MAZ, ISNULL(F.InsIncome, 0) AS DSW_MASH, ISNULL(F.GrossPay, 0) AS DSW_TOTL, ISNULL(F.EmpIns, 0) AS DSW_BIME,
+       0 AS DSW_PRATE, ISNULL(P.JobInit, '') AS DSW_JOB, ISNULL(P.NationalID, '') AS PER_NATCOD
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode LEFT JOIN P_InsurBranch B ON B.BranchCode = F.InsurBranch LEFT JOIN P_Tab_Job J ON J.BJob_Code = P.JobInit
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth AND F.InsurBranch = @Branch ORDER BY F.Pcode
+GO
+-- The workshop file (DSKKAR): the branch's one row with the totals of QR80_01's columns, the employer's and unemployment shares, and the employer's rate.
+CREATE PROCEDURE QR81_01 @Yeeaar int, @Moonth int, @Branch int
+AS
+SELECT ISNULL(B.WorkCode, '') AS DSK_ID, ISNULL(B.WorkDesc, '') AS DSK_NAME, ISNULL(B.BranchDesc, '') AS DSK_FARM, ISNULL(B.WorkAdr, '') AS DSK_ADRS, 0 AS DSK_KIND,
+       @Yeeaar % 100 AS DSK_YY, @Moonth AS DSK_MM, '01' AS DSK_LISTNO, N'ليست ماه ' + CAST(@Moonth AS nvarchar(2)) + N'/' + CAST(@Yeeaar AS nvarchar(4)) AS DSK_DISC,
+       COUNT(*) AS DSK_NUM, SUM(ISNULL(F.WorkDays, 0)) AS DSK_TDD, SUM(ROUND(ISNULL(F.FixSalary, 0) / 30, 0)) AS DSK_TROOZ, SUM(ISNULL(F.WorkPay, 0)) AS DSK_TMAH,
+       SUM(ISNULL(F.InsIncome, 0) - ISNULL(F.WorkPay, 0)) AS DSK_TMAZ, SUM(ISNULL(F.InsIncome, 0)) AS DSK_TMASH, SUM(ISNULL(F.GrossPay, 0)) AS DSK_TTOTL,
+       SUM(ISNULL(F.EmpIns, 0)) AS DSK_TBIME, SUM(ISNULL(F.BossIns, 0)) AS DSK_TKOSO, SUM(ISNULL(F.IdelIns, 0)) AS DSK_BIC,
+       ISNULL((SELECT T.BossIns FROM P_InsurTable T WHERE T.Yeeaar = @Yeeaar AND T.InsurType = B.InsurType), 0) AS DSK_RATE, 0 AS DSK_PRATE, 0 AS DSK_BIMH
+FROM P_Fish F JOIN P_InsurBranch B ON B.BranchCode = F.InsurBranch
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth AND F.InsurBranch = @Branch
+GROUP BY B.WorkCode, B.WorkDesc, B.BranchDesc, B.WorkAdr, B.InsurType
+GO

@@ -78,4 +78,41 @@ Public Class SalaryJobs2Tests
             IO.Directory.Delete(Dir, True)
         End Try
     End Sub
+    ' The insurance disk refuses a month whose staff lack an insurance number (listed in frmInsNoTest); once given, it reads the insured and workshop rows
+    ' (QR80_01, QR81_01) and stops where it writes DSKKAR00/DSKWOR00.dbf through the Visual FoxPro OLE DB provider (Mono has no OleDb).
+    <Fact>
+    Public Sub InsuranceDiskChecksTheInsuranceNumbersAndReachesTheDbfFiles()
+        TwoPayslips()
+        SQLLib.ExecuteX("Update P_Personel Set InsurNo = Null Where Pcode = 9952")
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "insDisk" & Process.GetCurrentProcess.Id)
+        IO.Directory.CreateDirectory(Dir)
+        Try
+            Dim Listed As New List(Of String), Later As List(Of String) = Nothing
+            Dim Texts = OnScreen("حقوق و دستمزد", "ساخت ديسك بيمه", Sub(F)
+                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 8
+                                                                     CType(Box(F, "BranchCode"), ComboBox).SelectedValue = 1
+                                                                     CType(Members.Field(F, "_FolderBrowserDialogTextDBF"), FolderBrowserDialog).SelectedPath = Dir
+                                                                     Dim Answer = Sub(D As Form)
+                                                                                      If D.GetType.Name = "frmInsNoTest" Then
+                                                                                          Dim G = CType(Box(D, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                                          Listed.Add(G.get_TextMatrix(1, 1) & " " & G.get_TextMatrix(1, 3) & " " & G.get_TextMatrix(1, 4))
+                                                                                          D.Close()
+                                                                                      ElseIf D.GetType.Name = "FrmDiskinf" Then
+                                                                                          D.Close()
+                                                                                      Else
+                                                                                          D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+                                                                                      End If
+                                                                                  End Sub
+                                                                     Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                     SQLLib.ExecuteX("Update P_Personel Set InsurNo = N'222' Where Pcode = 9952")
+                                                                     Later = Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                 End Sub)
+            Assert.Equal({"9952 احمدي "}, Listed.ToArray)
+            Assert.Contains("شماره بیمه یا کد شغل بیمه یاکدملی بعضی ازپرسنل وارد نشده", Texts)
+            Assert.Equal("5  OleDb is not implemented.", Texts.Concat(Later).Last)
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 9")
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
 End Class
