@@ -115,4 +115,27 @@ Public Class SalaryJobs2Tests
             IO.Directory.Delete(Dir, True)
         End Try
     End Sub
+    ' The advance voucher screen (op 602) writes the month's advances as a voucher: the advance debited to the person against its credit account.
+    <Fact>
+    Public Sub AdvanceVoucherScreenWritesTheVoucher()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Advance Where Yeeaar = 1405 And Moonth = 3 Insert Into P_Advance (Yeeaar, Moonth, Pcode, Advance, AstAccCred) Values (1405, 3, 9951, 6000000, 31101) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 11401, N'مساعده كاركنان', 114 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 11401) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
+                        "Update P_Constant Set AstAdvance = 11401, AstCredAdvance = 31101")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "صدور سند حسابداري مساعده", Sub(F)
+                                                                             Box(F, "Yeeaar").Text = "1405"
+                                                                             CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 2
+                                                                             Click(F, "m_Save")
+                                                                         End Sub, True)
+            Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+            Dim No = CInt(TestDb.Scalar("Select DocNo From P_Advance Where Yeeaar = 1405 And Moonth = 3"))
+            Assert.Equal({"11401 9951 6000000 0", "31101  0 6000000"},
+                         Lines("Select AstAccCode, DetailAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow"))
+        Finally
+            SQLLib.ExecuteX("Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo In (Select DocNo From P_Advance Where Yeeaar = 1405 And Moonth = 3) " &
+                            "Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (Select DocNo From P_Advance Where Yeeaar = 1405 And Moonth = 3) Delete From P_Advance Where Yeeaar = 1405 And Moonth = 3")
+        End Try
+    End Sub
 End Class
