@@ -291,7 +291,7 @@ BEGIN
     INSERT INTO P_Advance (Yeeaar, Moonth, Pcode, Advance, AstAccCred, DetailAccCred)
     SELECT @Y, @M, P.Pcode,
            ROUND((ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0)) * @Percent / 100
-                 - CASE WHEN @AfterLoan = 1 THEN ISNULL((SELECT SUM(U.InAmount) FROM P_NCPayDefUsual U WHERE U.PCode = P.Pcode AND U.PDType = 0 AND U.ActiveFlag = 1), 0) ELSE 0 END, 0),
+                 - CASE WHEN @AfterLoan = 1 THEN ISNULL((SELECT SUM(U.InAmount) FROM P_NCPayDefUsual U WHERE U.PCode = P.Pcode AND U.PDType = 1 AND U.ActiveFlag = 1), 0) ELSE 0 END, 0),
            NULLIF(@Ast, 0), NULLIF(@Detail, 0)
     FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
     WHERE P.idLeaveCause IS NULL AND P.IsAdvance = 1
@@ -367,8 +367,8 @@ BEGIN
            S.Fix / @H * ISNULL(A.night, 0) * ISNULL(C.CoeNight, 0.35),
            S.Fix / @H * ISNULL(A.Friday, 0) * ISNULL(C.CoeFriday, 0.4),
            S.Fix / @H * ISNULL(A.absence, 0) * ISNULL(C.CoeAbsence, 1),
-           ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = A.Pcode AND N.PDType = 1), 0),
            ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = A.Pcode AND N.PDType = 0), 0),
+           ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = A.Pcode AND N.PDType = 1), 0),
            ISNULL((SELECT SUM(V.Advance) FROM P_Advance V WHERE V.Yeeaar = @Y AND V.Moonth = @M AND V.Pcode = A.Pcode), 0)
     FROM P_Action A
     JOIN P_Personel P ON A.Pcode = P.Pcode
@@ -379,7 +379,7 @@ BEGIN
       AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = A.Pcode AND L.CalcYear * 100 + L.CalcMonth <= @Y * 100 + @M)
     UPDATE P_Fish SET GrossPay = WorkPay + OverPay + NightPay + FridayPay - AbsenceDed + NCIn WHERE Yeeaar = @Y AND Moonth = @M
     UPDATE P_Fish SET InsIncome = GrossPay - NCIn + ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
-                                                             WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = P_Fish.Pcode AND N.PDType = 1 AND D.InsIn = 1), 0)
+                                                             WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = P_Fish.Pcode AND N.PDType = 0 AND D.InsIn = 1), 0)
     WHERE Yeeaar = @Y AND Moonth = @M
     UPDATE P_Fish SET EmpIns = ROUND(InsIncome * ISNULL((SELECT T.EmpIns FROM P_InsurTable T JOIN P_Personel P ON T.InsurType = P.InsurType WHERE T.Yeeaar = @Y AND P.Pcode = P_Fish.Pcode), 0) / 100, 0),
                       BossIns = ROUND(InsIncome * ISNULL((SELECT T.BossIns FROM P_InsurTable T JOIN P_Personel P ON T.InsurType = P.InsurType WHERE T.Yeeaar = @Y AND P.Pcode = P_Fish.Pcode), 0) / 100, 0),
@@ -421,9 +421,9 @@ INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsen
     AdvancePercent, IsAdvandeMakeDoc, IsAdvanceAfterLoan, DocAutoFlag, IsOverLaw, GiftPayType, ShiftType, Lunch, defLunch, TraficAmnt, DayOfBuyWork, DocDateDay)
 VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'', 30, 0, 0, 0, 0, 0, 0, 0, 0, 0, 30, 30)
 -- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart); codes 1, 2, 3.
-INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
@@ -487,8 +487,8 @@ BEGIN
     FROM P_vwFishFields F JOIN p_DSalaryAcc2 A ON A.FName = F.FName
     WHERE F.Yeeaar = @Y AND F.Moonth = @M GROUP BY A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, A.DescR, A.FNamef
     INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
-    SELECT ISNULL(A.AstAccCode, D.AstAcc), CASE WHEN D.DetailType = 1 THEN N.PCode ELSE NULLIF(D.Detail, 0) END, CASE WHEN N.PDType = 1 THEN NULLIF(F.CostCode, 0) END,
-           D.PDDesc + N' ' + @Art, CASE WHEN N.PDType = 1 THEN N.InAmount ELSE 0 END, CASE WHEN N.PDType = 0 THEN N.InAmount ELSE 0 END
+    SELECT ISNULL(A.AstAccCode, D.AstAcc), CASE WHEN D.DetailType = 1 THEN N.PCode ELSE NULLIF(D.Detail, 0) END, CASE WHEN N.PDType = 0 THEN NULLIF(F.CostCode, 0) END,
+           D.PDDesc + N' ' + @Art, CASE WHEN N.PDType = 0 THEN N.InAmount ELSE 0 END, CASE WHEN N.PDType = 1 THEN N.InAmount ELSE 0 END
     FROM P_NCPayDef N JOIN P_Fish F ON F.Yeeaar = N.Yeeaar AND F.Moonth = N.Moonth AND F.Pcode = N.PCode
     JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
     LEFT JOIN P_NCPayDefIdAst A ON A.PdType = N.PDType AND A.PDCode = N.PDCode AND A.AstGroupCode = F.AstGroupCode

@@ -661,7 +661,7 @@ Public Class SalaryJobsTests
         For Each Amount In {"5000000", "6000000"}
             Dim Texts = OnScreen("حقوق و دستمزد", "مزاياي غيرمستمر", Sub(F)
                                                                      CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 7
-                                                                     CType(Box(F, "_pdtype_1"), RadioButton).Checked = True
+                                                                     CType(Box(F, "_pdtype_0"), RadioButton).Checked = True
                                                                      CType(Box(F, "PayDef"), ComboBox).SelectedValue = 2
                                                                      Enter(F, "pcode", "9951")
                                                                      Box(F, "Amount").Text = Amount
@@ -669,7 +669,7 @@ Public Class SalaryJobsTests
                                                                  End Sub)
             Assert.Equal({"ثبت انجام شد"}, Texts.ToArray)
         Next
-        Assert.Equal({"9951 1 2 6000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8"))
+        Assert.Equal({"9951 0 2 6000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8"))
     End Sub
 
     ' Lists the orders of the person on the Personel order screen (codes typed, the second left), ticks them and confirms.
@@ -762,7 +762,7 @@ Public Class SalaryJobsTests
         TwoEmployees()
         SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9951, 0, N'1001', 100000000, 88700000) " &
                         "Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 10, 220) Insert Into P_Advance (Yeeaar, Moonth, Pcode, Advance) Values (1405, 10, 9951, 5000000) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 10, 9951, 1, 2, 3000000)")
+                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 10, 9951, 0, 2, 3000000)")
         Try
             For Each R In {"ليست حقوق و مزايا|report2", "ليست پرداخت حقوق|report3", "كاركرد پرسنل|report6", "گزارش مزايا و كسور غير مستمر|report13",
                            "ليست مساعده كاركنان|report14", "گزارش پرداخت حقوق|report30", "گزارش پرداخت بانك جهت ديسك|report31"}
@@ -811,20 +811,20 @@ Public Class SalaryJobsTests
         Assert.Equal({"24"}, Lines("Select RVac From P_Personel Where Pcode = 9951"))
     End Sub
 
-    ' Non-continuous item definitions: an earning added through the item dialog with its account gets the next item code.
+    ' Non-continuous item definitions: a deduction (كسور) added through the item dialog with its account gets the next item code.
     <Fact>
-    Public Sub NonContinuousEarningIsDefined()
+    Public Sub NonContinuousDeductionIsDefined()
         VoucherAccounts()
-        SQLLib.ExecuteX("Delete From P_NcPayDefId Where PDDesc = N'حق ماموريت'")
+        SQLLib.ExecuteX("Delete From P_NcPayDefId Where PDDesc = N'بيمه تكميلي'")
         Dim Texts As New List(Of String)
         Texts.AddRange(OnScreen("حقوق و دستمزد", "مزايا و كسور غير مستمر", Sub(F) Texts.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "m_Add"), Sub(D)
                                                                                                                                           CType(Box(D, "_pdtype_1"), RadioButton).Checked = True
-                                                                                                                                          Box(D, "BaseDesc").Text = "حق ماموريت"
+                                                                                                                                          Box(D, "BaseDesc").Text = "بيمه تكميلي"
                                                                                                                                           Box(D, "AstAcc").Text = "81101"
                                                                                                                                           Click(D, "cmdOk")
                                                                                                                                           If D.Visible Then D.Close()
                                                                                                                                       End Sub)), True))
-        Assert.Equal({"1 81101 1"}, Lines("Select PDType, AstAcc, Case When PDCode > 3 Then 1 Else 0 End From P_NcPayDefId Where PDDesc = N'حق ماموريت'"))
+        Assert.Equal({"1 81101 1"}, Lines("Select PDType, AstAcc, Case When PDCode > 3 Then 1 Else 0 End From P_NcPayDefId Where PDDesc = N'بيمه تكميلي'"))
     End Sub
 
     ' The bank disk (Tejarat) writes the month's net pay into the Excel file the user picks: names, accounts and amounts.
