@@ -138,4 +138,28 @@ Public Class SalaryJobs2Tests
                             "Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (Select DocNo From P_Advance Where Yeeaar = 1405 And Moonth = 3) Delete From P_Advance Where Yeeaar = 1405 And Moonth = 3")
         End Try
     End Sub
+    ' The monthly non-continuous items screen: an earning (مزايا, PDType 0) of the month looked up for one employee, its amount typed in the grid and saved.
+    <Fact>
+    Public Sub MonthlyNonContinuousEarningIsEntered()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 5")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "مزايا و كسور غير مستمر ماهانه", Sub(F)
+                                                                                 Box(F, "txtYear").Text = "1405"
+                                                                                 CType(Box(F, "cboMonth"), ComboBox).SelectedIndex = 4
+                                                                                 CType(Box(F, "Option1"), RadioButton).Checked = True
+                                                                                 CType(Box(F, "cboNoe"), ComboBox).SelectedValue = 2
+                                                                                 Dim P = CType(Box(F, "VSFlexGrid1"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                                 P.Row = Enumerable.Range(2, P.Rows - 2).Single(Function(I) P.get_TextMatrix(I, 1) = "9951")
+                                                                                 Click(F, "btnLookup")
+                                                                                 Dim G = CType(Box(F, "VSFlexGrid2"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                                 Assert.Equal("9951 كارانه", G.get_TextMatrix(1, 1) & " " & G.get_TextMatrix(1, 4))
+                                                                                 TypeCell(G, 1, 3, "4000000")
+                                                                                 Click(F, "cmdSave")
+                                                                             End Sub)
+            Assert.Equal({"9951 0 2 4000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 5"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 5")
+        End Try
+    End Sub
 End Class
