@@ -162,4 +162,32 @@ Public Class SalaryJobs2Tests
             SQLLib.ExecuteX("Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 5")
         End Try
     End Sub
+    ' Standing claims and debts: a loan instalment (كسور) entered for an employee through the new-item dialog is stored and listed on lookup.
+    <Fact>
+    Public Sub StandingDebtIsEnteredAndListed()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_NCPayDefUsual Where PCode In (9951, 9952)")
+        Try
+            Dim Listed As String = ""
+            Dim Texts = OnScreen("حقوق و دستمزد", "مطالبات و ديون  پرسنل", Sub(F)
+                                                                         Dialogs.Answering(Of Form)(Sub() Click(F, "cmdNew"), Sub(D)
+                                                                                                                                Enter(D, "pcode", "9951")
+                                                                                                                                Box(D, "Price").Text = "5000000"
+                                                                                                                                Box(D, "totPrice").Text = "50000000"
+                                                                                                                                CType(Box(D, "Moonth"), ComboBox).SelectedIndex = 5
+                                                                                                                                Click(D, "m_save")
+                                                                                                                                If D.Visible Then D.Close()
+                                                                                                                            End Sub)
+                                                                         Dim P = CType(Box(F, "VSFlexGrid1"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                         P.Row = Enumerable.Range(2, P.Rows - 2).Single(Function(I) P.get_TextMatrix(I, 1) = "9951")
+                                                                         Click(F, "btnLookup")
+                                                                         Dim G = CType(Box(F, "VSflexGrid2"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                         Listed = G.get_TextMatrix(1, 1) & " " & G.get_TextMatrix(1, 3)
+                                                                     End Sub)
+            Assert.Equal({"1 3 9951 5000000 50000000 1405 6"}, Lines("Select PDType, PDCode, PCode, InAmount, totAmount, CalcYear, CalcMonth From P_NCPayDefUsual Where PCode = 9951"))
+            Assert.Equal("9951 5000000", Listed)
+        Finally
+            SQLLib.ExecuteX("Delete From P_NCPayDefUsual Where PCode In (9951, 9952)")
+        End Try
+    End Sub
 End Class

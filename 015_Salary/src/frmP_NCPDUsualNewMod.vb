@@ -59,9 +59,10 @@ Friend Class frmP_NCPDUsualNewMod
     ''' Call this once per instance, before showing the form. Each call appends the twelve months
     ''' again.
     ''' </summary>
-    Sub outcall(ByRef pPDType As Short, ByRef pPDCode As String, Optional ByRef pPCode As String = "", Optional ByRef pidNC As Short = -1, Optional ByRef pVSList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing)
+    Sub outcall(ByRef pPDType As Short, ByVal pPDCode As String, Optional ByRef pPCode As String = "", Optional ByRef pidNC As Short = -1, Optional ByRef pVSList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing)
         'pPDType : By this variable We find the type of Grant or deduction
         'pPDCode : By this Variable We find the code Grant or deduction
+        ' (by value: frmP_NCPDUsual passes its cboNoe.SelectedValue, which a by-reference copy-back would set to the text "3", losing the selection)
         'PPCode  : By This Variable We find the Personel Code 
 
         'Fil Month Combo
@@ -102,7 +103,8 @@ Friend Class frmP_NCPDUsualNewMod
         ' up in the unfiltered list.
         pdtype(pPDType).Checked = True
 
-        PayDef.SelectedValue = pPDCode
+        ' In the column's own type (int): Mono's ComboBox matches SelectedValue with Equals, without converting the text.
+        PayDef.SelectedValue = CInt(Val(pPDCode))
         pcode.Text = pPCode
         ' On first open, Cstate is still 0 here because GetData runs later. The leave-cause filter
         ' in pcode_valid therefore applies only to later Enter presses on a new record.
