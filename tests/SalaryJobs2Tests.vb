@@ -190,4 +190,35 @@ Public Class SalaryJobs2Tests
             SQLLib.ExecuteX("Delete From P_NCPayDefUsual Where PCode In (9951, 9952)")
         End Try
     End Sub
+    ' Shift management: the plan of the chosen branch's staff is loaded for the days typed (their usual shift), one day's shift is changed in
+    ' the grid as the shift list's pick does, and saving stores every listed day; loaded again the changed day keeps its shift.
+    <Fact>
+    Public Sub ShiftPlanIsLoadedEditedAndSaved()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_ActionShifts Where PCode In (9951, 9952) Delete From P_Base Where BaseType = 21 And BaseCode In (9951, 9952) " &
+                        "Insert Into P_Base (BaseType, BaseCode, BaseDesc, MinVal, Maxval) Values (21, 9951, N'صبح', 7, 15) Insert Into P_Base (BaseType, BaseCode, BaseDesc, MinVal, Maxval) Values (21, 9952, N'عصر', 15, 23) " &
+                        "Delete From P_Chart Where DepCode = 9951 Insert Into P_Chart (DepCode, DepDesc) Values (9951, N'توليد') Update P_Personel Set ShiftTemp = 9951 Where Pcode = 9951 " &
+                        "Update P_SalaryOrderLast Set CostCode = (Select DetailCode From Inventory Where InvCode = 1), DepId = (Select DepId From P_Chart Where DepCode = 9951) Where Pcode = 9951")
+        Try
+            Dim Shown As String() = Nothing
+            Dim Texts = OnScreen("پرسنلي", "مدیریت شیفت پرسنل", Sub(F)
+                                                                 Box(F, "TxtFdate").Text = "1405/02/01"
+                                                                 Box(F, "TxtTdate").Text = "1405/02/03"
+                                                                 Click(F, "CmdRet")
+                                                                 Dim GV = CType(Members.Field(F, "_GV"), DevExpress.XtraGrid.Views.Grid.GridView)
+                                                                 Dim Row = Enumerable.Range(0, GV.RowCount).First(Function(R) CInt(GV.GetRowCellValue(R, "PCode")) = 9951)
+                                                                 GV.FocusedRowHandle = Row + 1
+                                                                 GV.SetFocusedRowCellValue("ShiftTemp", 9952)
+                                                                 GV.SetFocusedRowCellValue("ShiftDesc", "عصر")
+                                                                 Click(F, "CmdSave")
+                                                                 Click(F, "CmdRet")
+                                                                 Shown = Enumerable.Range(0, GV.RowCount).Where(Function(R) Val(GV.GetRowCellValue(R, "PCode") & "") = 9951).Select(Function(R) CStr(GV.GetRowCellValue(R, "ActionDateStr") & " " & GV.GetRowCellValue(R, "ShiftDesc"))).ToArray()
+                                                             End Sub)
+            Assert.Contains(".ثبت انجام شد", Texts)
+            Assert.Equal({"1405/02/01 9951 صبح", "1405/02/02 9952 عصر", "1405/02/03 9951 صبح"}, Lines("Select ActionDateStr, ShiftTemp, ShiftDesc From P_ActionShifts Where PCode = 9951 Order By ActionDate"))
+            Assert.Equal({"1405/02/01 صبح", "1405/02/02 عصر", "1405/02/03 صبح"}, Shown)
+        Finally
+            SQLLib.ExecuteX("Delete From P_ActionShifts Where PCode In (9951, 9952) Update P_Personel Set ShiftTemp = Null Where Pcode = 9951")
+        End Try
+    End Sub
 End Class

@@ -50,7 +50,7 @@ namespace C1.Win.C1FlexGrid
         internal void Changed() { dirty = true; if (redraw) Invalidate(); }
         internal void StructureChanged(RowCol rc, bool added)
         {
-            if (!added && rc is Row && row >= rows.Count) { row = rows.Count > rows.Fixed ? rows.Count - 1 : -1; rowSel = row; }
+            if (!added && rc is Row && row >= rows.Count) { row = rows.Count - 1; rowSel = row; }
             if (!added && rc is Column && col >= cols.Count) { col = cols.Count - 1; colSel = col; }
             if (added) CursorToData();
         }
@@ -216,7 +216,7 @@ namespace C1.Win.C1FlexGrid
         public CellRange GetMergedRange(int r, int c) => GetCellRange(r, c);
 
         // ---- cursor and selection
-        public int Row { get => row; set => Select(value, col < 0 ? cols.Fixed : col); }
+        public int Row { get => row < rows.Count ? row : -1; set => Select(value, col < 0 ? cols.Fixed : col); } // a row cut off by Rows = n is no row
         public int Col { get => col; set => Select(row < 0 ? rows.Fixed : row, value); }
         public int RowSel { get => rowSel; set => Select(row, col, value, colSel, false); }
         public int ColSel { get => colSel; set => Select(row, col, rowSel, value, false); }
