@@ -221,4 +221,24 @@ Public Class SalaryJobs2Tests
             SQLLib.ExecuteX("Delete From P_ActionShifts Where PCode In (9951, 9952) Update P_Personel Set ShiftTemp = Null Where Pcode = 9951")
         End Try
     End Sub
+    ' The rank check lists the active staff whose last rank date is at least the months typed before the date, with the months now over.
+    <Fact>
+    Public Sub RankCheckListsTheStaffDueARank()
+        TwoEmployees()
+        SQLLib.ExecuteX("Update P_Personel Set rtbDate = " & DateConvert.DtoN("1400/01/01") & ", rtbOverMonth = 12 Where Pcode = 9951 Update P_Personel Set rtbDate = " & DateConvert.DtoN("1405/01/01") & " Where Pcode = 9952")
+        Try
+            Dim Listed As String() = Nothing
+            OnScreen("پرسنلي", "فرم چک کردن مازاد رتبه پرسنل", Sub(F)
+                                                                     Box(F, "Maskedbox1").Text = "1405/09/10"
+                                                                     Box(F, "Text1").Text = "48"
+                                                                     Click(F, "_Command1_2")
+                                                                     Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                     Listed = Enumerable.Range(1, G.Rows - 1).Where(Function(R) G.get_TextMatrix(R, 1) = "9951" Or G.get_TextMatrix(R, 1) = "9952").
+                                                                              Select(Function(R) G.get_TextMatrix(R, 1) & " " & G.get_TextMatrix(R, 5) & " " & G.get_TextMatrix(R, 6) & " " & G.get_TextMatrix(R, 7)).ToArray()
+                                                                 End Sub)
+            Assert.Equal({"9951 1400/01/01 12 68"}, Listed)
+        Finally
+            SQLLib.ExecuteX("Update P_Personel Set rtbDate = Null, rtbOverMonth = Null Where Pcode In (9951, 9952)")
+        End Try
+    End Sub
 End Class
