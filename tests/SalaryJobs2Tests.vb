@@ -241,4 +241,33 @@ Public Class SalaryJobs2Tests
             SQLLib.ExecuteX("Update P_Personel Set rtbDate = Null, rtbOverMonth = Null Where Pcode In (9951, 9952)")
         End Try
     End Sub
+    ' Automatic orders: a draft order for every active person with an order in force, its base pay by the expression typed (s1 + 1000000);
+    ' run again while the drafts stand, it refuses and lists the staff who have one.
+    <Fact>
+    Public Sub AutomaticOrdersMakeDraftsOnceOnly()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا')")
+        Try
+            Dim Listed As New List(Of String)
+            Dim Act = Sub(F As Form)
+                          CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956
+                          Box(F, "OrderDate").Text = "1405/10/01"
+                          Box(F, "ActDate").Text = "1405/10/01"
+                          Box(F, "CalcDate").Text = "1405/10"
+                          Box(F, "_salExp_1").Text = "s1 + 1000000"
+                          Dialogs.Answering(Of Form)(Sub() Click(F, "save"), Sub(D)
+                                                                                 Listed.Add(D.GetType.Name)
+                                                                                 D.Close()
+                                                                             End Sub)
+                      End Sub
+            Dim Texts = OnScreen("پرسنلي", "توليد خودكار احكام", Act)
+            Assert.Contains(Texts, Function(T) T.Contains("ثبت پيش نويس انجام شد"))
+            Assert.Equal({"9951 81000000 20000000 1405 10", "9952 61000000 0 1405 10"}, Lines("Select Pcode, Sal1, Sal2, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
+            OnScreen("پرسنلي", "توليد خودكار احكام", Act)
+            Assert.Equal({"frmOrderTest"}, Listed.ToArray)
+            Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode In (9951, 9952)")))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+        End Try
+    End Sub
 End Class
