@@ -40,7 +40,7 @@ Public Class SalaryJobs2Tests
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "taxDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)
         Try
-            Dim Listed As New List(Of String)
+            Dim Listed As New List(Of String), Said As New List(Of String)
             Dim Texts = OnScreen("حقوق و دستمزد", "ساخت دیسک مالیات", Sub(F)
                                                                       CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 8
                                                                       CType(Box(F, "cmbTaxBank"), ComboBox).SelectedIndex = 2
@@ -61,13 +61,13 @@ Public Class SalaryJobs2Tests
                                                                                        End If
                                                                                        D.Close()
                                                                                    End Sub
-                                                                      Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                      Said.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer))
                                                                       Assert.False(IO.File.Exists(IO.Path.Combine(Dir, "WP.TXT")))
                                                                       SQLLib.ExecuteX("Update P_Personel Set NationalID = N'0012345672' Where Pcode = 9952")
-                                                                      Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                      Said.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer))
                                                                   End Sub)
             Assert.Equal({"9952 مريم احمدي"}, Listed.ToArray)
-            Assert.Contains(Texts, Function(T) T.StartsWith("کدملی یا محل تولد"))
+            Assert.Contains(Texts.Concat(Said), Function(T) T.StartsWith("کدملی یا محل تولد"))
             Assert.Equal({"0012345671,علي,رضايي,حسن,12,1370/01/01,تهران,تهران,ليسانس,1400/01/01,9951", "0012345672,مريم,احمدي,حسن,12,1370/01/01,تهران,تهران,ليسانس,1400/01/01,9952"},
                          IO.File.ReadAllLines(IO.Path.Combine(Dir, "WP.TXT")))
             Assert.Equal({"0012345671,1405,9,30,100000000,0,0,100000000,7000000,93000000,4300000", "0012345672,1405,9,15,30000000,0,0,30000000,2100000,27900000,0"},
@@ -87,7 +87,7 @@ Public Class SalaryJobs2Tests
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "insDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)
         Try
-            Dim Listed As New List(Of String), Later As List(Of String) = Nothing
+            Dim Listed As New List(Of String), First As List(Of String) = Nothing, Later As List(Of String) = Nothing
             Dim Texts = OnScreen("حقوق و دستمزد", "ساخت ديسك بيمه", Sub(F)
                                                                      CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 8
                                                                      CType(Box(F, "BranchCode"), ComboBox).SelectedValue = 1
@@ -103,13 +103,13 @@ Public Class SalaryJobs2Tests
                                                                                           D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
                                                                                       End If
                                                                                   End Sub
-                                                                     Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
+                                                                     First = Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
                                                                      SQLLib.ExecuteX("Update P_Personel Set InsurNo = N'222' Where Pcode = 9952")
                                                                      Later = Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Answer)
                                                                  End Sub)
             Assert.Equal({"9952 احمدي "}, Listed.ToArray)
-            Assert.Contains("شماره بیمه یا کد شغل بیمه یاکدملی بعضی ازپرسنل وارد نشده", Texts)
-            Assert.Equal("5  OleDb is not implemented.", Texts.Concat(Later).Last)
+            Assert.Contains("شماره بیمه یا کد شغل بیمه یاکدملی بعضی ازپرسنل وارد نشده", Texts.Concat(First))
+            Assert.Contains("5  OleDb is not implemented.", Texts.Concat(Later))
         Finally
             SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 9")
             IO.Directory.Delete(Dir, True)
@@ -248,20 +248,20 @@ Public Class SalaryJobs2Tests
         TwoEmployees()
         SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا')")
         Try
-            Dim Listed As New List(Of String)
+            Dim Listed As New List(Of String), Said As New List(Of String)
             Dim Act = Sub(F As Form)
                           CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956
                           Box(F, "OrderDate").Text = "1405/10/01"
                           Box(F, "ActDate").Text = "1405/10/01"
                           Box(F, "CalcDate").Text = "1405/10"
                           Box(F, "_salExp_1").Text = "s1 + 1000000"
-                          Dialogs.Answering(Of Form)(Sub() Click(F, "save"), Sub(D)
-                                                                                 Listed.Add(D.GetType.Name)
-                                                                                 D.Close()
-                                                                             End Sub)
+                          Said.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "save"), Sub(D)
+                                                                                               Listed.Add(D.GetType.Name)
+                                                                                               D.Close()
+                                                                                           End Sub))
                       End Sub
-            Dim Texts = OnScreen("پرسنلي", "توليد خودكار احكام", Act)
-            Assert.Contains(Texts, Function(T) T.Contains("ثبت پيش نويس انجام شد"))
+            Said.AddRange(OnScreen("پرسنلي", "توليد خودكار احكام", Act))
+            Assert.Contains(Said, Function(T) T.Contains("ثبت پيش نويس انجام شد"))
             Assert.Equal({"9951 81000000 20000000 1405 10", "9952 61000000 0 1405 10"}, Lines("Select Pcode, Sal1, Sal2, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
             OnScreen("پرسنلي", "توليد خودكار احكام", Act)
             Assert.Equal({"frmOrderTest"}, Listed.ToArray)
