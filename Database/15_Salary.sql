@@ -291,7 +291,7 @@ BEGIN
     INSERT INTO P_Advance (Yeeaar, Moonth, Pcode, Advance, AstAccCred, DetailAccCred)
     SELECT @Y, @M, P.Pcode,
            ROUND((ISNULL(O.Sal1,0)+ISNULL(O.Sal2,0)+ISNULL(O.Sal3,0)+ISNULL(O.Sal4,0)+ISNULL(O.Sal5,0)+ISNULL(O.Sal6,0)+ISNULL(O.Sal7,0)+ISNULL(O.Sal8,0)+ISNULL(O.Sal9,0)+ISNULL(O.Sal10,0)+ISNULL(O.Sal11,0)+ISNULL(O.Sal12,0)) * @Percent / 100
-                 - CASE WHEN @AfterLoan = 1 THEN ISNULL((SELECT SUM(U.InAmount) FROM P_NCPayDefUsual U WHERE U.PCode = P.Pcode AND U.PDType = 0 AND U.ActiveFlag = 1), 0) ELSE 0 END, 0),
+                 - CASE WHEN @AfterLoan = 1 THEN ISNULL((SELECT SUM(U.InAmount) FROM P_NCPayDefUsual U WHERE U.PCode = P.Pcode AND U.PDType = 1 AND U.ActiveFlag = 1), 0) ELSE 0 END, 0),
            NULLIF(@Ast, 0), NULLIF(@Detail, 0)
     FROM P_Personel P JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode
     WHERE P.idLeaveCause IS NULL AND P.IsAdvance = 1
@@ -367,8 +367,8 @@ BEGIN
            S.Fix / @H * ISNULL(A.night, 0) * ISNULL(C.CoeNight, 0.35),
            S.Fix / @H * ISNULL(A.Friday, 0) * ISNULL(C.CoeFriday, 0.4),
            S.Fix / @H * ISNULL(A.absence, 0) * ISNULL(C.CoeAbsence, 1),
-           ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = A.Pcode AND N.PDType = 1), 0),
            ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = A.Pcode AND N.PDType = 0), 0),
+           ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = A.Pcode AND N.PDType = 1), 0),
            ISNULL((SELECT SUM(V.Advance) FROM P_Advance V WHERE V.Yeeaar = @Y AND V.Moonth = @M AND V.Pcode = A.Pcode), 0)
     FROM P_Action A
     JOIN P_Personel P ON A.Pcode = P.Pcode
@@ -379,7 +379,7 @@ BEGIN
       AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = A.Pcode AND L.CalcYear * 100 + L.CalcMonth <= @Y * 100 + @M)
     UPDATE P_Fish SET GrossPay = WorkPay + OverPay + NightPay + FridayPay - AbsenceDed + NCIn WHERE Yeeaar = @Y AND Moonth = @M
     UPDATE P_Fish SET InsIncome = GrossPay - NCIn + ISNULL((SELECT SUM(N.InAmount) FROM P_NCPayDef N JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
-                                                             WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = P_Fish.Pcode AND N.PDType = 1 AND D.InsIn = 1), 0)
+                                                             WHERE N.Yeeaar = @Y AND N.Moonth = @M AND N.PCode = P_Fish.Pcode AND N.PDType = 0 AND D.InsIn = 1), 0)
     WHERE Yeeaar = @Y AND Moonth = @M
     UPDATE P_Fish SET EmpIns = ROUND(InsIncome * ISNULL((SELECT T.EmpIns FROM P_InsurTable T JOIN P_Personel P ON T.InsurType = P.InsurType WHERE T.Yeeaar = @Y AND P.Pcode = P_Fish.Pcode), 0) / 100, 0),
                       BossIns = ROUND(InsIncome * ISNULL((SELECT T.BossIns FROM P_InsurTable T JOIN P_Personel P ON T.InsurType = P.InsurType WHERE T.Yeeaar = @Y AND P.Pcode = P_Fish.Pcode), 0) / 100, 0),
@@ -421,9 +421,9 @@ INSERT INTO P_Constant (CYear, LastMonth, CoeOver, CoeFriday, CoeNight, CoeAbsen
     AdvancePercent, IsAdvandeMakeDoc, IsAdvanceAfterLoan, DocAutoFlag, IsOverLaw, GiftPayType, ShiftType, Lunch, defLunch, TraficAmnt, DayOfBuyWork, DocDateDay)
 VALUES (1405, 1, 1.4, 0.4, 0.35, 1, 1.4, 29, 0, 0, N'', N'', 30, 0, 0, 0, 0, 0, 0, 0, 0, 0, 30, 30)
 -- One earning and one deduction of each pay kind the non-continuous screens list (PayType 0 monthly, 1 instalment, 2 paid apart); codes 1, 2, 3.
-INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
-INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'پاداش', 1, 0, 0, 0, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (0, N'كارانه', 1, 0, 0, 2, 0, 0, 1, 0, 0)
+INSERT INTO P_NcPayDefId (PDType, PDDesc, TaxIn, InsIn, TaxNC, PayType, RemainType, RemainInFish, ActiveFlag, NoCost, DetailType) VALUES (1, N'قسط وام', 0, 0, 0, 1, 1, 1, 1, 0, 0)
 INSERT INTO P_SalDesc (saldesc1, saldesc2, saldesc3, saldesc4, saldesc5, saldesc6, saldesc7, saldesc8, saldesc9, saldesc10, saldesc11, saldesc12)
 VALUES (N'حقوق پايه', N'حق مسكن', N'بن كارگري', N'حق اولاد', N'حق سنوات', N'حق جذب', N'حق شغل', N'ساير', N'', N'', N'', N'')
 INSERT INTO P_SalFix (Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8) VALUES (1, 1, 1, 1, 1, 1, 1, 0)
@@ -487,8 +487,8 @@ BEGIN
     FROM P_vwFishFields F JOIN p_DSalaryAcc2 A ON A.FName = F.FName
     WHERE F.Yeeaar = @Y AND F.Moonth = @M GROUP BY A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, A.DescR, A.FNamef
     INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
-    SELECT ISNULL(A.AstAccCode, D.AstAcc), CASE WHEN D.DetailType = 1 THEN N.PCode ELSE NULLIF(D.Detail, 0) END, CASE WHEN N.PDType = 1 THEN NULLIF(F.CostCode, 0) END,
-           D.PDDesc + N' ' + @Art, CASE WHEN N.PDType = 1 THEN N.InAmount ELSE 0 END, CASE WHEN N.PDType = 0 THEN N.InAmount ELSE 0 END
+    SELECT ISNULL(A.AstAccCode, D.AstAcc), CASE WHEN D.DetailType = 1 THEN N.PCode ELSE NULLIF(D.Detail, 0) END, CASE WHEN N.PDType = 0 THEN NULLIF(F.CostCode, 0) END,
+           D.PDDesc + N' ' + @Art, CASE WHEN N.PDType = 0 THEN N.InAmount ELSE 0 END, CASE WHEN N.PDType = 1 THEN N.InAmount ELSE 0 END
     FROM P_NCPayDef N JOIN P_Fish F ON F.Yeeaar = N.Yeeaar AND F.Moonth = N.Moonth AND F.Pcode = N.PCode
     JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
     LEFT JOIN P_NCPayDefIdAst A ON A.PdType = N.PDType AND A.PDCode = N.PDCode AND A.AstGroupCode = F.AstGroupCode
@@ -690,4 +690,71 @@ GO
 INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'Gift3', 1, N'عيدي')
 INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'CostAmount', 1, N'بازخريد سنوات')
 INSERT INTO p_DSalaryAcc1 (FName, AstGroupCode, FNamef) VALUES (N'RVacPrice', 1, N'ذخيره مرخصي')
+GO
+-- Tax disk (frmMakeMaliatDisk), comma files for the tax office's program, no header line. QR91_03: the month's staff whose national ID
+-- (10 digits), birth or issue place, birth date, father's name, education or employment date is missing; Pname is the person's name.
+CREATE VIEW QR91_03 AS
+SELECT F.Yeeaar AS [Year], F.Moonth AS [Month], P.Pcode, ISNULL(P.Fname, '') + ' ' + ISNULL(P.Lname, '') AS Pname
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE LEN(ISNULL(P.NationalID, '')) <> 10 OR ISNULL(P.BPlace, '') = '' OR ISNULL(P.IdPlace, '') = '' OR ISNULL(P.BDatestr, '') = ''
+   OR ISNULL(P.Pname, '') = '' OR P.idGradCode IS NULL OR ISNULL(P.EmployDatestr, '') = ''
+GO
+-- WP.TXT: the month's staff: national ID, name, surname, father's name, ID number, birth date and place, issue place, education, employment date, code.
+CREATE PROCEDURE QR94_01 @Yeeaar int, @Moonth int
+AS
+SELECT P.NationalID, P.Fname, P.Lname, P.Pname, ISNULL(P.IdNo, '') AS IdNo, P.BDatestr, P.BPlace, P.IdPlace, ISNULL(G.BaseDesc, '') AS Education, P.EmployDatestr, P.Pcode
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode LEFT JOIN P_Base G ON G.idBase = P.idGradCode
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth ORDER BY P.Pcode
+GO
+-- WH<yyyymm>.TXT: one line a payslip: national ID, year, month, days, fixed pay, overtime (over, night, Friday), other pay, gross, insurance, taxable income, tax.
+CREATE PROCEDURE QR91_02 @Yeeaar int, @Moonth int
+AS
+SELECT P.NationalID, F.Yeeaar, F.Moonth, ISNULL(F.WorkDays, 0) AS WorkDays, ISNULL(F.WorkPay, 0) AS WorkPay,
+       ISNULL(F.OverPay, 0) + ISNULL(F.NightPay, 0) + ISNULL(F.FridayPay, 0) AS OverPay, ISNULL(F.NCIn, 0) AS NCIn, ISNULL(F.GrossPay, 0) AS GrossPay,
+       ISNULL(F.EmpIns, 0) AS EmpIns, ISNULL(F.TaxIncome, 0) AS TaxIncome, ISNULL(F.Tax, 0) AS Tax
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth ORDER BY F.Pcode
+GO
+-- WK<yyyymm>.TXT: the month's summary line: year, month, staff count, gross, taxable income and tax totals, then the payment as typed
+-- (bank as its list position, voucher date, account, bank branch, cheque serial and date, currency kind, payment way).
+CREATE PROCEDURE QR91_05 @Yeeaar int, @Moonth int, @Bank int, @DocDate nvarchar(10), @Account nvarchar(40), @Branch nvarchar(40), @CheqSerial nvarchar(40), @CheqDate nvarchar(10), @PayKind int, @PayType int
+AS
+SELECT @Yeeaar AS Yeeaar, @Moonth AS Moonth, COUNT(*) AS Num, SUM(ISNULL(F.GrossPay, 0)) AS GrossPay, SUM(ISNULL(F.TaxIncome, 0)) AS TaxIncome, SUM(ISNULL(F.Tax, 0)) AS Tax,
+       @Bank AS Bank, @DocDate AS DocDate, @Account AS Account, @Branch AS Branch, @CheqSerial AS CheqSerial, @CheqDate AS CheqDate, @PayKind AS PayKind, @PayType AS PayType
+FROM P_Fish F WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth
+GO
+-- Insurance disk (frmMakeInsDisk). QR60_01: the month's staff whose insurance number, insurance job code or national ID (10 digits) is missing.
+CREATE VIEW QR60_01 AS
+SELECT F.Yeeaar, F.Moonth, F.InsurBranch, P.Pcode, P.Fname, P.Lname, P.InsurNo, P.JobInit, P.NationalID
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE ISNULL(P.InsurNo, '') = '' OR ISNULL(P.JobInit, '') = '' OR LEN(ISNULL(P.NationalID, '')) <> 10
+GO
+-- The insured file (DSKWOR): one row a payslip of the branch, in the insurance organisation's field names: workshop, year, month, list,
+-- insurance number, names, identity, sex, nationality, job, start date within the month, days, daily and monthly wage, insured benefits,
+-- insured pay, total pay, the employee's share, job code and national ID.
+CREATE PROCEDURE QR80_01 @Yeeaar int, @Moonth int, @Branch int
+AS
+SELECT ISNULL(B.WorkCode, '') AS DSW_ID, @Yeeaar % 100 AS DSW_YY, @Moonth AS DSW_MM, '01' AS DSW_LISTNO, ISNULL(P.InsurNo, '') AS DSW_ID1,
+       ISNULL(P.Fname, '') AS DSW_FNAME, ISNULL(P.Lname, '') AS DSW_LNAME, ISNULL(P.Pname, '') AS DSW_DNAME, ISNULL(P.IdNo, '') AS DSW_IDNO, ISNULL(P.IdPlace, '') AS DSW_IDPLC,
+       '' AS DSW_IDATE, ISNULL(P.BDatestr, '') AS DSW_BDATE, CASE P.Sex WHEN 1 THEN N'زن' ELSE N'مرد' END AS DSW_SEX, ISNULL(P.Nation, N'ايراني') AS DSW_NAT,
+       ISNULL(J.BJob_Desc, '') AS DSW_OCP,
+       CASE WHEN LEFT(ISNULL(P.EmployDatestr, ''), 7) = CAST(@Yeeaar AS varchar(4)) + '/' + RIGHT('0' + CAST(@Moonth AS varchar(2)), 2) THEN P.EmployDatestr ELSE '' END AS DSW_SDATE, '' AS DSW_EDATE,
+       ISNULL(F.WorkDays, 0) AS DSW_DD, ROUND(ISNULL(F.FixSalary, 0) / 30, 0) AS DSW_ROOZ, ISNULL(F.WorkPay, 0) AS DSW_MAH,
+       ISNULL(F.InsIncome, 0) - ISNULL(F.WorkPay, 0) AS DSW_MAZ, ISNULL(F.InsIncome, 0) AS DSW_MASH, ISNULL(F.GrossPay, 0) AS DSW_TOTL, ISNULL(F.EmpIns, 0) AS DSW_BIME,
+       0 AS DSW_PRATE, ISNULL(P.JobInit, '') AS DSW_JOB, ISNULL(P.NationalID, '') AS PER_NATCOD
+FROM P_Fish F JOIN P_Personel P ON P.Pcode = F.Pcode LEFT JOIN P_InsurBranch B ON B.BranchCode = F.InsurBranch LEFT JOIN P_Tab_Job J ON J.BJob_Code = P.JobInit
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth AND F.InsurBranch = @Branch ORDER BY F.Pcode
+GO
+-- The workshop file (DSKKAR): the branch's one row with the totals of QR80_01's columns, the employer's and unemployment shares, and the employer's rate.
+CREATE PROCEDURE QR81_01 @Yeeaar int, @Moonth int, @Branch int
+AS
+SELECT ISNULL(B.WorkCode, '') AS DSK_ID, ISNULL(B.WorkDesc, '') AS DSK_NAME, ISNULL(B.BranchDesc, '') AS DSK_FARM, ISNULL(B.WorkAdr, '') AS DSK_ADRS, 0 AS DSK_KIND,
+       @Yeeaar % 100 AS DSK_YY, @Moonth AS DSK_MM, '01' AS DSK_LISTNO, N'ليست ماه ' + CAST(@Moonth AS nvarchar(2)) + N'/' + CAST(@Yeeaar AS nvarchar(4)) AS DSK_DISC,
+       COUNT(*) AS DSK_NUM, SUM(ISNULL(F.WorkDays, 0)) AS DSK_TDD, SUM(ROUND(ISNULL(F.FixSalary, 0) / 30, 0)) AS DSK_TROOZ, SUM(ISNULL(F.WorkPay, 0)) AS DSK_TMAH,
+       SUM(ISNULL(F.InsIncome, 0) - ISNULL(F.WorkPay, 0)) AS DSK_TMAZ, SUM(ISNULL(F.InsIncome, 0)) AS DSK_TMASH, SUM(ISNULL(F.GrossPay, 0)) AS DSK_TTOTL,
+       SUM(ISNULL(F.EmpIns, 0)) AS DSK_TBIME, SUM(ISNULL(F.BossIns, 0)) AS DSK_TKOSO, SUM(ISNULL(F.IdelIns, 0)) AS DSK_BIC,
+       ISNULL((SELECT T.BossIns FROM P_InsurTable T WHERE T.Yeeaar = @Yeeaar AND T.InsurType = B.InsurType), 0) AS DSK_RATE, 0 AS DSK_PRATE, 0 AS DSK_BIMH
+FROM P_Fish F JOIN P_InsurBranch B ON B.BranchCode = F.InsurBranch
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth AND F.InsurBranch = @Branch
+GROUP BY B.WorkCode, B.WorkDesc, B.BranchDesc, B.WorkAdr, B.InsurType
 GO
