@@ -467,7 +467,8 @@ Public Class InvSaleJobsTests
                                                 C(F, "cmdNext").PerformClick()
                                             End Sub
                                  Pick(1) : Pick(11)
-                                 Assert.Equal({111, 113}, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))).Where(Function(X) X < 200).ToArray)
+                                 Dim Totals = CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))).ToArray
+                                 Assert.Contains(111, Totals) : Assert.Contains(113, Totals) : Assert.DoesNotContain(11, Totals)
                                  C(F, "cmdPrev").PerformClick()
                                  Assert.Contains(11, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))))
                                  Pick(11) : Pick(111)

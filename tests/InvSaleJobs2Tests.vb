@@ -1,0 +1,47 @@
+Imports JMPUB
+Imports Xunit
+
+' 005_Inv and 006_Sale screens as their users take them (second file); codes 918x are this file's own.
+Public Class InvSaleJobs2Tests
+    Private Shared Function C(ByVal F As Object, ByVal Name As String) As Object
+        Return Members.Field(F, "_" & Name)
+    End Function
+
+    ' Invoice credit days (frmFactCreditDays): a missing delay percentage is refused; then the chosen customer group's invoice issued
+    ' from a request shows what was collected against it, what remains, and the days left to its due date.
+    <Fact>
+    Public Sub InvoiceCreditDaysShowWhatIsCollectedAndWhatRemains()
+        Dim Due = "1405/02/08"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
+                                   " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181" &
+                                   " Delete From I_UserTypeDetailClassAllow Where ClassCode = 9181 Delete From A_DetailClass Where ClassCode = 9181" &
+                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9181, N'مشتريان پخش', 2)" &
+                                   " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 9181, 1 From Z_Systems" &
+                                   " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass, GroupId) Select 91801, N'فروشگاه البرز', 9181, groupId From A_detailGroup Where groupCode = 9181" &
+                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801" &
+                                   " Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, Price, lastStatus) Values (N'1405', 1, 91801, 1, " & DateConvert.DtoN("1405/01/20") & ", 400000, 1)" &
+                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo, Creditdays) Select idRP, N'1405', 91801, 1, 1, 1, 400000, 91801, 12, N'1405', 91801, 0 From RecPay Where ReceiveNo = 91801")
+               End Sub)
+        MainTests.FromRibbon("فروش", "وضعیت فاکتورها",
+                             Sub(F)
+                                 Dim Grp = C(F, "ChkComboInv")
+                                 Dim Items = CType(Grp.Properties.Items, IEnumerable).Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem).ToList
+                                 Dim Mine = Items.Single(Function(I) CStr(I.Description) = "مشتريان شمال")
+                                 Grp.EditValue = CStr(Mine.Value)
+                                 C(F, "TxtSaleFdate").Text = "1405/01/01" : C(F, "TxtSaleTdate").Text = "1405/01/31"
+                                 C(F, "txtTakhir").Text = "" : C(F, "txtTjil").Text = "1"
+                                 Assert.Equal({".درصد تاخیر خالی است"}, Dialogs.Answering(Sub() C(F, "CmdRet").PerformClick()))
+                                 C(F, "txtTakhir").Text = "2"
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "CmdRet").PerformClick()))
+                                 Dim T = CType(C(F, "MGrid").DataSource, DataTable)
+                                 Assert.Equal(1, T.Rows.Count)
+                                 Dim R = T.Rows(0)
+                                 Assert.Equal({"91801", "400000", "600000", Due}, {CStr(R("FactNo")), CStr(R("RecPrice")), CStr(R("MandehPrice")), CStr(R("SaresidDateStr"))})
+                                 Assert.Equal(DateConvert.DtoN("1405/02/09") - CLng(Pub1.curDateN), CLng(R("TakhirDays")))
+                             End Sub)
+    End Sub
+End Class
