@@ -253,3 +253,10 @@ LEFT JOIN Good G ON G.GoodCode = X.GoodCode
 WHERE X.Stock <> X.InOut
 ORDER BY X.GoodCode
 GO
+-- A batch of a good with the good's name and unit (frmBatch looks a batch up by good, year and number).
+CREATE VIEW G_vwGoodBatchV
+AS
+SELECT B.*, G.GoodName, G.CountUnit
+FROM G_GoodBatch B
+LEFT JOIN Good G ON G.GoodCode = B.GoodCode
+GO

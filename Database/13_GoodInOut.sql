@@ -136,6 +136,9 @@ CREATE TABLE G_GoodBatch (
     ExpireType smallint NOT NULL DEFAULT 0,
     closed bit NOT NULL DEFAULT 0,
     InvPlace nvarchar(50) NULL,
+    -- the batch's identity codes, maker and count, and its test and contract dates (005 frmBatch)
+    UID nvarchar(50) NULL, IRC nvarchar(50) NULL, GTIN nvarchar(50) NULL, Country nvarchar(100) NULL, Company nvarchar(100) NULL,
+    BCount float NULL, StrCompExp nvarchar(50) NULL, TestDate int NULL, TestDateStr nvarchar(10) NULL, UK_strExpireDate nvarchar(10) NULL, ConstractDate int NULL,
     PRIMARY KEY (FinancYear, GoodCode, BatchNo)
 )
 GO

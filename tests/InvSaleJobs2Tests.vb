@@ -44,4 +44,33 @@ Public Class InvSaleJobs2Tests
                                  Assert.Equal(DateConvert.DtoN("1405/02/09") - CLng(Pub1.curDateN), CLng(R("TakhirDays")))
                              End Sub)
     End Sub
+    ' Batches (frmBatch): a good's batch is refused without its number, saved once confirmed with its description, code and
+    ' Jalali expiry date, found again by its number, and Ctrl+D shows its dates in the Gregorian calendar.
+    <Fact>
+    Public Sub BatchIsSavedFoundAgainAndShownInGregorian()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181")
+               End Sub)
+        MainTests.FromRibbon("انبار", "تعريف سري ساخت",
+                             Sub(F)
+                                 Dim Find = Sub(No As String)
+                                                C(F, "BatchNo").Text = No : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
+                                            End Sub
+                                 C(F, "GoodCode").Text = "1002" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
+                                 Assert.Equal("مهره فولادي", C(F, "GoodName").Text)
+                                 Find("")
+                                 Assert.Equal({"شماره سري را وارد كنيد"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Find("9181")
+                                 C(F, "BatchDsc").Text = "سري بهار" : C(F, "UID").Text = "U-9181" : C(F, "mseExpireDate").Text = "1406/06/31"
+                                 Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C(F, "cmdSave").PerformClick()))
+                                 Find("9181")
+                                 Assert.Equal({"سري بهار", "U-9181", "1406/06/31"}, {C(F, "BatchDsc").Text, C(F, "UID").Text, C(F, "mseExpireDate").Text})
+                                 Members.Invoke(C(F, "mseExpireDate"), "OnKeyDown", New KeyEventArgs(Keys.ControlKey))
+                                 Members.Invoke(C(F, "mseExpireDate"), "OnKeyDown", New KeyEventArgs(Keys.D))
+                                 Assert.Equal("2027/09/22", C(F, "mseExpireDate").Text)
+                             End Sub)
+        Ui.Run(Sub() Assert.Equal({"1405 سري بهار U-9181 " & DateConvert.DtoN("1406/06/31") & " 1406/06/31 2027/09/22"},
+                                  CType(SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181"), DataTable).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
+    End Sub
 End Class

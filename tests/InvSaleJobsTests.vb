@@ -479,7 +479,7 @@ Public Class InvSaleJobsTests
     End Sub
 
     ' Runs an action answering Yes to each question it asks (Mono draws a message box as a form with its buttons); returns the texts shown.
-    Private Shared Function Confirming(ByVal Act As Action) As List(Of String)
+    Friend Shared Function Confirming(ByVal Act As Action) As List(Of String)
         Dim Texts As New List(Of String)
         Ui.Run(Sub()
                    Dim Tm As New Timer With {.Interval = 300}
