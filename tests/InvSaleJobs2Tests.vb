@@ -73,4 +73,39 @@ Public Class InvSaleJobs2Tests
         Ui.Run(Sub() Assert.Equal({"1405 سري بهار U-9181 " & DateConvert.DtoN("1406/06/31") & " 1406/06/31 2027/09/22"},
                                   CType(SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181"), DataTable).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
     End Sub
+    ' Save-as of a warehouse receipt (013 frmGoodInOut's save-as opens 005 frmGoodInOutSaveAs): a number already taken is refused;
+    ' the type and the new number chosen in the dialog are handed to the receipt on screen.
+    <Fact>
+    Public Sub ReceiptSaveAsHandsTheNewTypeAndNumberToTheReceipt()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   For Each No In {9182, 9183}
+                       SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
+                   Next
+                   SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9182, 101, 20100, N'1405/01/11')")
+                   SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9182, 1, N'1002', 7 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9182")
+                   SQLLib.ExecuteX("I_spDRInsert " & TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9182"))
+               End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "رسيد انبار",
+                             Sub(F)
+                                 Dim G = CType(F, InvAcc.frmGoodInOut)
+                                 G.mseRDNo.Text = "9182"
+                                 Dialogs.Answering(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter)))
+                                 Assert.Equal("1002", G.vsfGoodList.TextMatrix(1, 5))
+                                 Dim Texts As List(Of String) = Nothing
+                                 Dialogs.Answering(Of Form)(Sub() G.TlbSaveAs.PerformClick(),
+                                     Sub(D)
+                                         C(D, "cmbRDType").SelectedIndex = 0 : Members.Invoke(C(D, "cmbRDType"), "OnLeave", EventArgs.Empty)
+                                         C(D, "dcmTypeNo").SelectedIndex = 0
+                                         C(D, "txtRDNo").Text = "9182"
+                                         Texts = Dialogs.Answering(Sub() C(D, "Command1").PerformClick())
+                                         C(D, "txtRDNo").Text = "9183"
+                                         C(D, "Command1").PerformClick()
+                                     End Sub)
+                                 Assert.Equal({"اين شماره قبلا ثبت گرديده است."}, Texts)
+                                 Assert.Equal("9183", G.mseRDNo.Text)
+                                 Assert.Equal("101", CStr(G.dcmTypeNo.SelectedValue))
+                             End Sub)
+        Ui.Run(Sub() SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9182"))
+    End Sub
 End Class

@@ -182,6 +182,7 @@ Partial Class frmGoodInOutSaveAs
         '
         'dcmTypeNo
         '
+        Me.dcmTypeNo.DataSource = Me.adcRecDlvTypeSource
         Me.dcmTypeNo.DisplayMember = "RecDlvTypeDsc"
         Me.dcmTypeNo.FormattingEnabled = True
         Me.dcmTypeNo.Location = New System.Drawing.Point(7, 40)
