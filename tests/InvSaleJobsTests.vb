@@ -64,9 +64,9 @@ Public Class InvSaleJobsTests
                                      C(F, "btnfildel").PerformClick()
                                      Assert.Equal("", Find.Text)
                                      Members.Invoke(Find, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-                                     ' the terms offered for the goods of branch 1: each good's own circular
+                                     ' the terms offered for the goods of branch 1: each good's own circular (goods 11xx are other tests')
                                      Dim Terms As DataTable = C(F, "RepositoryItemGridLookUpEdit1").DataSource
-                                     Assert.Equal({"1001 30*1", "1002 60*1"}, Terms.Rows.Cast(Of DataRow).Select(Function(R) R("GoodCode") & " " & R("ItemDesc1")).OrderBy(Function(S) S).ToArray)
+                                     Assert.Equal({"1001 30*1", "1002 60*1"}, Terms.Rows.Cast(Of DataRow).Where(Function(R) CStr(R("GoodCode")) < "1100").Select(Function(R) R("GoodCode") & " " & R("ItemDesc1")).OrderBy(Function(S) S).ToArray)
                                      Assert.Equal({"1002"}, Enumerable.Range(0, GV2.RowCount).Select(Function(I) CStr(GV2.GetRowCellValue(I, "GoodCode"))).ToArray)
                                      C(F, "DetailCode1").Text = "9171" : C(F, "DetailCode2").Text = "9172"
                                      Dim R1 = Enumerable.Range(0, GV1.RowCount).First(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = "1001")
