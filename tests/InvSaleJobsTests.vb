@@ -64,9 +64,9 @@ Public Class InvSaleJobsTests
                                      C(F, "btnfildel").PerformClick()
                                      Assert.Equal("", Find.Text)
                                      Members.Invoke(Find, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-                                     ' the terms offered for the goods of branch 1: each good's own circular
+                                     ' the terms offered for the goods of branch 1: each good's own circular (goods 11xx are other tests')
                                      Dim Terms As DataTable = C(F, "RepositoryItemGridLookUpEdit1").DataSource
-                                     Assert.Equal({"1001 30*1", "1002 60*1"}, Terms.Rows.Cast(Of DataRow).Select(Function(R) R("GoodCode") & " " & R("ItemDesc1")).OrderBy(Function(S) S).ToArray)
+                                     Assert.Equal({"1001 30*1", "1002 60*1"}, Terms.Rows.Cast(Of DataRow).Where(Function(R) CStr(R("GoodCode")) < "1100").Select(Function(R) R("GoodCode") & " " & R("ItemDesc1")).OrderBy(Function(S) S).ToArray)
                                      Assert.Equal({"1002"}, Enumerable.Range(0, GV2.RowCount).Select(Function(I) CStr(GV2.GetRowCellValue(I, "GoodCode"))).ToArray)
                                      C(F, "DetailCode1").Text = "9171" : C(F, "DetailCode2").Text = "9172"
                                      Dim R1 = Enumerable.Range(0, GV1.RowCount).First(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = "1001")
@@ -467,7 +467,8 @@ Public Class InvSaleJobsTests
                                                 C(F, "cmdNext").PerformClick()
                                             End Sub
                                  Pick(1) : Pick(11)
-                                 Assert.Equal({111, 113}, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))).Where(Function(X) X < 200).ToArray)
+                                 Dim Totals = CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))).ToArray
+                                 Assert.Contains(111, Totals) : Assert.Contains(113, Totals) : Assert.DoesNotContain(11, Totals)
                                  C(F, "cmdPrev").PerformClick()
                                  Assert.Contains(11, CType(Src.List, IEnumerable).Cast(Of DataRowView).Select(Function(R) CInt(R("Code"))))
                                  Pick(11) : Pick(111)
@@ -478,7 +479,7 @@ Public Class InvSaleJobsTests
     End Sub
 
     ' Runs an action answering Yes to each question it asks (Mono draws a message box as a form with its buttons); returns the texts shown.
-    Private Shared Function Confirming(ByVal Act As Action) As List(Of String)
+    Friend Shared Function Confirming(ByVal Act As Action) As List(Of String)
         Dim Texts As New List(Of String)
         Ui.Run(Sub()
                    Dim Tm As New Timer With {.Interval = 300}

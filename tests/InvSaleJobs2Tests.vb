@@ -1,0 +1,111 @@
+Imports JMPUB
+Imports Xunit
+
+' 005_Inv and 006_Sale screens as their users take them (second file); codes 918x are this file's own.
+Public Class InvSaleJobs2Tests
+    Private Shared Function C(ByVal F As Object, ByVal Name As String) As Object
+        Return Members.Field(F, "_" & Name)
+    End Function
+
+    ' Invoice credit days (frmFactCreditDays): a missing delay percentage is refused; then the chosen customer group's invoice issued
+    ' from a request shows what was collected against it, what remains, and the days left to its due date.
+    <Fact>
+    Public Sub InvoiceCreditDaysShowWhatIsCollectedAndWhatRemains()
+        Dim Due = "1405/02/08"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
+                                   " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181" &
+                                   " Delete From I_UserTypeDetailClassAllow Where ClassCode = 9181 Delete From A_DetailClass Where ClassCode = 9181" &
+                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9181, N'مشتريان پخش', 2)" &
+                                   " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 9181, 1 From Z_Systems" &
+                                   " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass, GroupId) Select 91801, N'فروشگاه البرز', 9181, groupId From A_detailGroup Where groupCode = 9181" &
+                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801" &
+                                   " Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, Price, lastStatus) Values (N'1405', 1, 91801, 1, " & DateConvert.DtoN("1405/01/20") & ", 400000, 1)" &
+                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo, Creditdays) Select idRP, N'1405', 91801, 1, 1, 1, 400000, 91801, 12, N'1405', 91801, 0 From RecPay Where ReceiveNo = 91801")
+               End Sub)
+        MainTests.FromRibbon("فروش", "وضعیت فاکتورها",
+                             Sub(F)
+                                 Dim Grp = C(F, "ChkComboInv")
+                                 Dim Items = CType(Grp.Properties.Items, IEnumerable).Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem).ToList
+                                 Dim Mine = Items.Single(Function(I) CStr(I.Description) = "مشتريان شمال")
+                                 Grp.EditValue = CStr(Mine.Value)
+                                 C(F, "TxtSaleFdate").Text = "1405/01/01" : C(F, "TxtSaleTdate").Text = "1405/01/31"
+                                 C(F, "txtTakhir").Text = "" : C(F, "txtTjil").Text = "1"
+                                 Assert.Equal({".درصد تاخیر خالی است"}, Dialogs.Answering(Sub() C(F, "CmdRet").PerformClick()))
+                                 C(F, "txtTakhir").Text = "2"
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "CmdRet").PerformClick()))
+                                 Dim T = CType(C(F, "MGrid").DataSource, DataTable)
+                                 Assert.Equal(1, T.Rows.Count)
+                                 Dim R = T.Rows(0)
+                                 Assert.Equal({"91801", "400000", "600000", Due}, {CStr(R("FactNo")), CStr(R("RecPrice")), CStr(R("MandehPrice")), CStr(R("SaresidDateStr"))})
+                                 Assert.Equal(DateConvert.DtoN("1405/02/09") - CLng(Pub1.curDateN), CLng(R("TakhirDays")))
+                             End Sub)
+    End Sub
+    ' Batches (frmBatch): a good's batch is refused without its number, saved once confirmed with its description, code and
+    ' Jalali expiry date, found again by its number, and Ctrl+D shows its dates in the Gregorian calendar.
+    <Fact>
+    Public Sub BatchIsSavedFoundAgainAndShownInGregorian()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181")
+               End Sub)
+        MainTests.FromRibbon("انبار", "تعريف سري ساخت",
+                             Sub(F)
+                                 Dim Find = Sub(No As String)
+                                                C(F, "BatchNo").Text = No : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
+                                            End Sub
+                                 C(F, "GoodCode").Text = "1002" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
+                                 Assert.Equal("مهره فولادي", C(F, "GoodName").Text)
+                                 Find("")
+                                 Assert.Equal({"شماره سري را وارد كنيد"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Find("9181")
+                                 C(F, "BatchDsc").Text = "سري بهار" : C(F, "UID").Text = "U-9181" : C(F, "mseExpireDate").Text = "1406/06/31"
+                                 Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C(F, "cmdSave").PerformClick()))
+                                 Find("9181")
+                                 Assert.Equal({"سري بهار", "U-9181", "1406/06/31"}, {C(F, "BatchDsc").Text, C(F, "UID").Text, C(F, "mseExpireDate").Text})
+                                 Members.Invoke(C(F, "mseExpireDate"), "OnKeyDown", New KeyEventArgs(Keys.ControlKey))
+                                 Members.Invoke(C(F, "mseExpireDate"), "OnKeyDown", New KeyEventArgs(Keys.D))
+                                 Assert.Equal("2027/09/22", C(F, "mseExpireDate").Text)
+                             End Sub)
+        Ui.Run(Sub() Assert.Equal({"1405 سري بهار U-9181 " & DateConvert.DtoN("1406/06/31") & " 1406/06/31 2027/09/22"},
+                                  CType(SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181"), DataTable).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
+    End Sub
+    ' Save-as of a warehouse receipt (013 frmGoodInOut's save-as opens 005 frmGoodInOutSaveAs): a number already taken is refused;
+    ' the type and the new number chosen in the dialog are handed to the receipt on screen.
+    <Fact>
+    Public Sub ReceiptSaveAsHandsTheNewTypeAndNumberToTheReceipt()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   For Each No In {9182, 9183}
+                       SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
+                   Next
+                   SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9182, 101, 20100, N'1405/01/11')")
+                   SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9182, 1, N'1002', 7 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9182")
+                   SQLLib.ExecuteX("I_spDRInsert " & TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9182"))
+               End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "رسيد انبار",
+                             Sub(F)
+                                 Dim G = CType(F, InvAcc.frmGoodInOut)
+                                 G.mseRDNo.Text = "9182"
+                                 Dialogs.Answering(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter)))
+                                 Assert.Equal("1002", G.vsfGoodList.TextMatrix(1, 5))
+                                 Dim Texts As List(Of String) = Nothing
+                                 Dialogs.Answering(Of Form)(Sub() G.TlbSaveAs.PerformClick(),
+                                     Sub(D)
+                                         C(D, "cmbRDType").SelectedIndex = 0 : Members.Invoke(C(D, "cmbRDType"), "OnLeave", EventArgs.Empty)
+                                         C(D, "dcmTypeNo").SelectedIndex = 0
+                                         C(D, "txtRDNo").Text = "9182"
+                                         Texts = Dialogs.Answering(Sub() C(D, "Command1").PerformClick())
+                                         C(D, "txtRDNo").Text = "9183"
+                                         C(D, "Command1").PerformClick()
+                                     End Sub)
+                                 Assert.Equal({"اين شماره قبلا ثبت گرديده است."}, Texts)
+                                 Assert.Equal("9183", G.mseRDNo.Text)
+                                 Assert.Equal("101", CStr(G.dcmTypeNo.SelectedValue))
+                             End Sub)
+        Ui.Run(Sub() SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9182"))
+    End Sub
+End Class
