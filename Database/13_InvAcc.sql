@@ -577,3 +577,164 @@ LEFT JOIN Good g ON g.GoodCode = v.GoodCode
 LEFT JOIN A_AccDocuments d ON d.FinancYear = v.FinancYear AND d.TempDocNo = v.AutoDocNo
 WHERE v.idEstDoc IS NOT NULL
 GO
+-- 013 standard rates (issue 14)
+-- A good's standard rate per year (frmStandardFee): the shares entered (MatShare, WageShare, OverShare), the shares in force
+-- (Std..., set when the change is applied: frmUpdateStandardFee mode 1) and those in force before the last change (Pre..., mode 3 undo).
+CREATE TABLE INA_StandardFee (
+    FinancYear nvarchar(4) NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    MatShare float NULL,
+    WageShare float NULL,
+    OverShare float NULL,
+    actDate int NULL,
+    userCode int NULL,
+    autoUpdate bit NOT NULL DEFAULT 0,
+    StdMatShare float NULL,
+    StdWageShare float NULL,
+    StdOverShare float NULL,
+    PreMatShare float NULL,
+    PreWageShare float NULL,
+    PreOverShare float NULL,
+    PRIMARY KEY (FinancYear, GoodCode)
+)
+GO
+-- The price of each priced receipt/delivery line (frmStandardFee: a rate may not change once the year has one for the good).
+CREATE VIEW GoodRDPrice
+AS
+SELECT RD_UID, RD_UID AS GP_UID, Fee, Price FROM GoodRecDlv WHERE Price IS NOT NULL
+GO
+-- Goods with their standard rate of each year: StandardFee is the rate in force, UpdateControl 1 while the shares entered differ from it
+-- (or none is in force yet) (frmStandardFee).
+CREATE VIEW INA_StandardFeeName
+AS
+SELECT g.GoodCode, g.GoodName, g.CatCode, s.FinancYear, s.MatShare, s.WageShare, s.OverShare, s.autoUpdate,
+    s.StdMatShare + s.StdWageShare + s.StdOverShare AS StandardFee,
+    CAST(CASE WHEN s.GoodCode IS NULL THEN 0 WHEN s.StdMatShare IS NULL OR s.StdMatShare <> s.MatShare OR s.StdWageShare <> s.WageShare
+        OR s.StdOverShare <> s.OverShare THEN 1 ELSE 0 END AS bit) AS UpdateControl
+FROM Good g LEFT JOIN INA_StandardFee s ON s.GoodCode = g.GoodCode
+GO
+-- Every good of each year with its standard rate (0: none in force); updateControl 1: no rate in force yet, or one entered and not applied (frmUpdateStandardFee mode 1).
+CREATE VIEW INA_vwStandardFee
+AS
+SELECT y.FinancYear, g.CatCode, g.GoodCode, g.GoodName, g.GoodName AS pGoodName, ISNULL(s.StdMatShare + s.StdWageShare + s.StdOverShare, 0) AS StandardFee,
+    s.MatShare, s.WageShare, s.OverShare, ISNULL(s.autoUpdate, 0) AS autoUpdate,
+    CASE WHEN s.StdMatShare IS NULL OR s.StdMatShare <> s.MatShare OR s.StdWageShare <> s.WageShare OR s.StdOverShare <> s.OverShare THEN 1 ELSE 0 END AS updateControl
+FROM Good g CROSS JOIN A_FinancYearInf y LEFT JOIN INA_StandardFee s ON s.GoodCode = g.GoodCode AND s.FinancYear = y.FinancYear
+GO
+-- Receipt/delivery lines with the description of their voucher and the standard rate in force for their good (Std: 1 priced at it).
+CREATE VIEW INA_vwRecDlvUsingGoodSTD
+AS
+SELECT d.FinancYear, d.idRD, d.RD_UID, d.InvCode, d.GoodCode, g.GoodName AS pGoodName, g.CatCode, d.Amount, d.Price, h.idEstDoc, t.momOpCode,
+    t.RecDlvTypeDsc + N' ' + CAST(h.RDNo AS nvarchar(10)) + N' - ' + h.StrDate + N' - ' + i.InvName AS RecDlvDsc,
+    CASE WHEN d.MatPrice IS NULL THEN 0 ELSE 1 END AS Std, ISNULL(t.PricingType, h.RDType) AS PricingType,
+    s.StdMatShare + s.StdWageShare + s.StdOverShare AS StandardFee, s.StdMatShare AS MatShare, s.StdWageShare AS WageShare, s.StdOverShare AS OverShare, s.autoUpdate
+FROM GoodRecDlv d
+JOIN GoodRecDlvH h ON h.idRD = d.idRD
+JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+JOIN Inventory i ON i.InvCode = h.InvCode
+JOIN Good g ON g.GoodCode = d.GoodCode
+JOIN INA_StandardFee s ON s.FinancYear = d.FinancYear AND s.GoodCode = d.GoodCode AND s.StdMatShare IS NOT NULL
+GO
+-- Goods with a standard rate in force and their receipts/deliveries not priced yet, each under its good (GoodCode Null) (frmUpdateStandardFee mode 2).
+CREATE VIEW INA_vwBatchSTDEstimate
+AS
+SELECT FinancYear, CatCode, CAST(NULL AS int) AS InvNo, GoodCode AS pGoodCode, GoodCode, pGoodName, pGoodName AS GoodName, CAST(NULL AS nvarchar(200)) AS RecDlvDsc,
+    CAST(NULL AS int) AS idRD, MAX(StandardFee) AS StandardFee, MAX(MatShare) AS MatShare, MAX(WageShare) AS WageShare, MAX(OverShare) AS OverShare, MAX(CAST(autoUpdate AS int)) AS autoUpdate
+FROM INA_vwRecDlvUsingGoodSTD WHERE Price IS NULL AND PricingType <> 0 GROUP BY FinancYear, CatCode, GoodCode, pGoodName
+UNION ALL
+SELECT DISTINCT FinancYear, CatCode, InvCode, GoodCode, NULL, pGoodName, NULL, RecDlvDsc, idRD, NULL, NULL, NULL, NULL, NULL
+FROM INA_vwRecDlvUsingGoodSTD WHERE Price IS NULL AND PricingType <> 0
+GO
+-- Goods with receipts/deliveries priced at the standard rate and still without their voucher, each under its good (frmUpdateStandardFee mode 3).
+CREATE VIEW INA_vwBatchSTDDoc
+AS
+SELECT FinancYear, CatCode, GoodCode AS pGoodCode, GoodCode, pGoodName, pGoodName AS GoodName, CAST(NULL AS nvarchar(200)) AS RecDlvDsc,
+    CAST(NULL AS int) AS idRD, MAX(StandardFee) AS StandardFee, MAX(MatShare) AS MatShare, MAX(WageShare) AS WageShare, MAX(OverShare) AS OverShare, MAX(CAST(autoUpdate AS int)) AS autoUpdate
+FROM INA_vwRecDlvUsingGoodSTD WHERE Std = 1 AND idEstDoc IS NULL GROUP BY FinancYear, CatCode, GoodCode, pGoodName
+UNION ALL
+SELECT DISTINCT FinancYear, CatCode, GoodCode, NULL, pGoodName, NULL, RecDlvDsc, idRD, NULL, NULL, NULL, NULL, NULL
+FROM INA_vwRecDlvUsingGoodSTD WHERE Std = 1 AND idEstDoc IS NULL
+GO
+-- Receipts/deliveries with a line priced at the standard rate, priced in full and without voucher (frmUpdateStandardFee mode 3).
+CREATE VIEW INA_vwRDSTDEstimatedNoDocIDRDs
+AS
+SELECT DISTINCT v.idRD, v.momOpCode, b.DocDesc
+FROM INA_vwRecDlvUsingGoodSTD v LEFT JOIN BaseDoc b ON b.OpCode = v.momOpCode
+WHERE v.Std = 1 AND v.idEstDoc IS NULL AND NOT EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = v.idRD AND d.Price IS NULL)
+GO
+-- Prices the lines of a year's goods listed in #Good at the rate in force (Fee, Price and its material, wage and overhead shares):
+-- @All 0 the lines not priced yet, 1 also those priced at the standard rate whose voucher is not issued.
+CREATE PROCEDURE INA_spSTDPrice @FinancYear nvarchar(4), @All bit
+AS
+BEGIN
+    UPDATE GoodRecDlv SET
+        Fee = (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+        Price = Amount * (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+        MatPrice = Amount * (SELECT s.StdMatShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+        WagePrice = Amount * (SELECT s.StdWageShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+        OverPrice = Amount * (SELECT s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode)
+    WHERE RD_UID IN (SELECT v.RD_UID FROM INA_vwRecDlvUsingGoodSTD v WHERE v.FinancYear = @FinancYear AND v.GoodCode IN (SELECT GoodCode FROM #Good)
+        AND v.PricingType <> 0 AND (v.Price IS NULL OR (@All = 1 AND v.Std = 1 AND v.idEstDoc IS NULL)))
+END
+GO
+-- Puts the shares entered for the goods in #Good in force (keeping those before for an undo) and prices again their lines at the
+-- standard rate still without voucher (frmUpdateStandardFee mode 1).
+CREATE PROCEDURE INA_spSTDChangeCommit @FinancYear nvarchar(4)
+AS
+BEGIN
+    UPDATE INA_StandardFee SET PreMatShare = StdMatShare, PreWageShare = StdWageShare, PreOverShare = StdOverShare,
+        StdMatShare = MatShare, StdWageShare = WageShare, StdOverShare = OverShare
+    WHERE FinancYear = @FinancYear AND GoodCode IN (SELECT GoodCode FROM #Good)
+        AND (StdMatShare IS NULL OR StdMatShare <> MatShare OR StdWageShare <> WageShare OR StdOverShare <> OverShare)
+    UPDATE Good SET StandardFee = (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = @FinancYear AND s.GoodCode = Good.GoodCode)
+    WHERE GoodCode IN (SELECT s.GoodCode FROM INA_StandardFee s WHERE s.FinancYear = @FinancYear AND s.StdMatShare IS NOT NULL) AND GoodCode IN (SELECT GoodCode FROM #Good)
+    EXEC INA_spSTDPrice @FinancYear, 1
+END
+GO
+-- Drops the shares entered for a good and not applied: back to those in force (none in force: the entry goes) (frmUpdateStandardFee mode 1).
+CREATE PROCEDURE INA_spSTDChangeRestore @FinancYear nvarchar(4), @GoodCode nvarchar(30)
+AS
+BEGIN
+    DELETE FROM INA_StandardFee WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND StdMatShare IS NULL
+    UPDATE INA_StandardFee SET MatShare = StdMatShare, WageShare = StdWageShare, OverShare = StdOverShare WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode
+END
+GO
+-- Takes back the last rate change applied to the goods in #Good (financYear, GoodCode): the shares before it are in force and entered again,
+-- and their lines at the standard rate without voucher are priced again at them (frmUpdateStandardFee mode 3).
+CREATE PROCEDURE INA_spSTDChangeUndo
+AS
+BEGIN
+    UPDATE INA_StandardFee SET StdMatShare = PreMatShare, StdWageShare = PreWageShare, StdOverShare = PreOverShare,
+        MatShare = PreMatShare, WageShare = PreWageShare, OverShare = PreOverShare, PreMatShare = NULL, PreWageShare = NULL, PreOverShare = NULL
+    WHERE PreMatShare IS NOT NULL AND EXISTS (SELECT 1 FROM #Good t WHERE t.GoodCode = INA_StandardFee.GoodCode AND LTRIM(RTRIM(t.financYear)) = INA_StandardFee.FinancYear)
+    UPDATE Good SET StandardFee = (SELECT MAX(s.StdMatShare + s.StdWageShare + s.StdOverShare) FROM INA_StandardFee s JOIN #Good t ON t.GoodCode = s.GoodCode AND LTRIM(RTRIM(t.financYear)) = s.FinancYear WHERE s.GoodCode = Good.GoodCode)
+    WHERE GoodCode IN (SELECT GoodCode FROM #Good)
+    DECLARE @Year nvarchar(4)
+    SELECT @Year = MIN(LTRIM(RTRIM(financYear))) FROM #Good
+    IF @Year IS NOT NULL EXEC INA_spSTDPrice @Year, 1
+END
+GO
+-- Prices at the standard rate in force the lines not priced yet of the goods in #Good (frmUpdateStandardFee mode 2).
+CREATE PROCEDURE INA_spSTDSelfUpdate @FinancYear nvarchar(4)
+AS
+BEGIN
+    EXEC INA_spSTDPrice @FinancYear, 0
+END
+GO
+-- Issues the voucher of each receipt/delivery in #idrds (INA_spDocControlDocGenWithiDRD): on its own date (@DocDate Null) or on @DocDate;
+-- a refused one is noted in its row and its refusal reaches the caller.
+CREATE PROCEDURE INA_spDocControlDocGen @FinancYear nvarchar(4), @DocDate int, @SysCode smallint, @UserCode int
+AS
+BEGIN
+    DECLARE @idRD int, @R int, @DateType smallint, @Note nvarchar(500)
+    SET @DateType = CASE WHEN @DocDate IS NULL THEN 1 ELSE 2 END
+    SELECT @idRD = MIN(idrd) FROM #idrds
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        SET @R = 0
+        EXEC @R = INA_spDocControlDocGenWithiDRD @FinancYear, @DateType, @DocDate, @SysCode, @UserCode, @idRD
+        IF @R <> 0 UPDATE #idrds SET note = N'صادر نشد' WHERE idrd = @idRD
+        SELECT @idRD = MIN(idrd) FROM #idrds WHERE idrd > @idRD
+    END
+END
+GO

@@ -6,7 +6,7 @@ Imports Xunit
 Public Class InvAccCostingTests
     ' Category Cat (stock and counter account: Accounts) with goods Cat-1 and Cat-2; receipt FirstNo of
     ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09).
-    Private Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal Accounts As String = "11101, 11301")
+    Friend Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal Accounts As String = "11101, 11301")
         TestDb.LoggedIn()
         SQLLib.ExecuteX("Delete From A_AccDocItems Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
                         " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
@@ -24,7 +24,7 @@ Public Class InvAccCostingTests
     End Sub
 
     ' Deletes the vouchers issued for the receipts/deliveries FirstNo.. (so the year's accounts are left as they were).
-    Private Shared Sub Unissued(ByVal FirstNo As Integer)
+    Friend Shared Sub Unissued(ByVal FirstNo As Integer)
         Ui.Run(Sub() SQLLib.ExecuteX("Declare @I int Select @I = Min(idEstDoc) From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
                                      " While @I Is Not Null Begin Exec INA_spDeleteDocWithIdRD @I Select @I = Min(idEstDoc) From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " End"))
     End Sub
@@ -81,7 +81,7 @@ Public Class InvAccCostingTests
     End Function
 
     ' Per voucher line of a receipt/delivery: account, debit, credit.
-    Private Shared Function Voucher(ByVal RDNo As Integer) As String
+    Friend Shared Function Voucher(ByVal RDNo As Integer) As String
         Return String.Join(" ", SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where RDNo = " & RDNo & " Order By idRow").Rows.Cast(Of DataRow).
                            Select(Function(R) R(0) & ":" & CDec(R(1)) & "/" & CDec(R(2))))
     End Function
@@ -140,7 +140,7 @@ Public Class InvAccCostingTests
         Assert.Equal("", Voucher(97111))
     End Sub
     ' Runs Act pressing the first button (Yes, or OK) of each message box and closing the error list (Errdlg); returns their texts.
-    Private Shared Function SayingYes(ByVal Act As Action) As List(Of String)
+    Friend Shared Function SayingYes(ByVal Act As Action) As List(Of String)
         Dim Texts As New List(Of String)
         Dim Tm As New Timer With {.Interval = 300}
         AddHandler Tm.Tick, Sub()

@@ -25,11 +25,12 @@ Friend Class frmStandardFee
             pf = ParentForm_Renamed
             pf.Enabled = False
             Windows.Forms.Application.DoEvents()
+            ' Shown first: Load (run by Show) empties the fields.
+            Me.Show()
             txtFinancYear.Text = pFinYear
             txtGoodCode.Text = pGoodCode
             txtGoodCode_Valid()
             txtGoodCode.Enabled = False
-            Me.Show()
         End If
     End Sub
     ''' <summary>
