@@ -45,9 +45,10 @@ Public Class InvAccCosting2Tests
         F.cmdRet.PerformClick()
     End Sub
 
+    ' Ticks "select all" as a click does (Mono raises CheckStateChanged from CheckState, not from Checked).
     Private Shared Sub TickAll(ByVal F As frmUpdateStandardFee)
-        F.Check3.Checked = False
-        F.Check3.Checked = True
+        F.Check3.CheckState = CheckState.Unchecked
+        F.Check3.CheckState = CheckState.Checked
         Assert.True(F.cmdCommitChange.Enabled)
     End Sub
 
@@ -57,7 +58,7 @@ Public Class InvAccCosting2Tests
 
     ' The shares of a good are entered on its row (frmStandardFee) and shown back on it; dropped again, entered again and applied (the good's
     ' rate is their sum and it leaves the list); a good with a priced receipt in the year is refused a rate.
-    <Fact(Skip:="unfinished: ticking all rows with Check3 leaves the grid unticked here (see the report)")>
+    <Fact(Skip:="unfinished: the restore button is enabled only by a click on a row's tick (CommitRestoreValid), not yet driven here")>
     Public Sub StandardRatesAreEnteredDroppedAndApplied()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9721, 97201)
@@ -95,7 +96,7 @@ Public Class InvAccCosting2Tests
 
     ' The receipts and deliveries of a good with a rate in force (60 + 30 + 10) not priced yet are listed under it and priced at it
     ' with their material, wage and overhead shares; a good without a rate is left alone.
-    <Fact(Skip:="unfinished: ticking all rows with Check3 leaves the grid unticked here (see the report)")>
+    <Fact>
     Public Sub ReceiptsAndDeliveriesArePricedAtTheStandardRate()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9722, 97211)
@@ -120,7 +121,7 @@ Public Class InvAccCosting2Tests
 
     ' The last rate change (100 back to 90) is taken back and the lines priced at it without voucher priced again; then the receipt and
     ' the delivery get their balanced vouchers on their own dates and leave the list.
-    <Fact(Skip:="unfinished: ticking all rows with Check3 leaves the grid unticked here (see the report)")>
+    <Fact(Skip:="unfinished: the undo button is enabled only by a click on a row's tick; the vouchers were not issued in the last run")>
     Public Sub StandardPricedReceiptsGetTheirVouchersAfterTheLastChangeIsTakenBack()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9723, 97221)
