@@ -52,13 +52,21 @@ Public Class InvAccCosting2Tests
         Assert.True(F.cmdCommitChange.Enabled)
     End Sub
 
+    ' Ticks the first row with the space key, as the user does.
+    Private Shared Sub TickFirst(ByVal F As frmUpdateStandardFee)
+        F.fglist.Row = 1
+        F.fglist.Col = 1
+        Members.Invoke(F.fglist, "OnKeyDown", New KeyEventArgs(Keys.Space))
+        Assert.True(F.cmdRestoreChange.Enabled)
+    End Sub
+
     Private Shared Function Codes(ByVal F As frmUpdateStandardFee) As String
         Return String.Join(" ", Enumerable.Range(1, F.fglist.Rows - 1).Select(Function(R) F.fglist.TextMatrix(R, 1)).Where(Function(S) S <> ""))
     End Function
 
     ' The shares of a good are entered on its row (frmStandardFee) and shown back on it; dropped again, entered again and applied (the good's
     ' rate is their sum and it leaves the list); a good with a priced receipt in the year is refused a rate.
-    <Fact(Skip:="unfinished: the restore button is enabled only by a click on a row's tick (CommitRestoreValid), not yet driven here")>
+    <Fact(Skip:="unfinished: Space on a row (fglist_KeyDown) fails on Not ""False"" (the tick column's text); restore is enabled only by it or a mouse click on column 0")>
     Public Sub StandardRatesAreEnteredDroppedAndApplied()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9721, 97201)
@@ -80,7 +88,7 @@ Public Class InvAccCosting2Tests
                        Assert.Equal("9721-1 9721-2", Codes(F))
                        Assert.Equal("آيا براي ثبت مطمن هستيد؟", Enter(F, {"5", "5", "5"}))
                        Assert.Equal("5", F.fglist.TextMatrix(1, 5))
-                       TickAll(F)
+                       TickFirst(F)
                        Assert.Equal("", String.Join("|", InvAccCostingTests.SayingYes(Sub() F.cmdRestoreChange.PerformClick())))
                        Assert.Equal("", F.fglist.TextMatrix(1, 5))
                        Enter(F, {"60", "30", "10"})
@@ -121,7 +129,7 @@ Public Class InvAccCosting2Tests
 
     ' The last rate change (100 back to 90) is taken back and the lines priced at it without voucher priced again; then the receipt and
     ' the delivery get their balanced vouchers on their own dates and leave the list.
-    <Fact(Skip:="unfinished: the undo button is enabled only by a click on a row's tick; the vouchers were not issued in the last run")>
+    <Fact(Skip:="unfinished: as above for the undo button; the vouchers were not issued in the last run")>
     Public Sub StandardPricedReceiptsGetTheirVouchersAfterTheLastChangeIsTakenBack()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9723, 97221)
@@ -134,7 +142,7 @@ Public Class InvAccCosting2Tests
                        Sub(F)
                            Listed(F, 9723)
                            Assert.Equal("9723-1", Codes(F))
-                           TickAll(F)
+                           TickFirst(F)
                            Assert.Equal("", String.Join("|", InvAccCostingTests.SayingYes(Sub() F.cmdRestoreChange.PerformClick())))
                            F.opnForm(0).Checked = True
                            TickAll(F)
