@@ -66,7 +66,7 @@ Public Class InvAccCosting2Tests
 
     ' The shares of a good are entered on its row (frmStandardFee) and shown back on it; dropped again, entered again and applied (the good's
     ' rate is their sum and it leaves the list); a good with a priced receipt in the year is refused a rate.
-    <Fact(Skip:="unfinished: Space on a row (fglist_KeyDown) fails on Not ""False"" (the tick column's text); restore is enabled only by it or a mouse click on column 0")>
+    <Fact>
     Public Sub StandardRatesAreEnteredDroppedAndApplied()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9721, 97201)

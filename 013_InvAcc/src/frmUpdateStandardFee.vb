@@ -788,7 +788,7 @@ err_:
 	Private Sub fglist_KeyDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles fglist.KeyDown
 		If eventArgs.KeyCode = System.Windows.Forms.Keys.Space Then
 			' Space toggles the check cell of the current row.
-			Me.fglist.TextMatrix(Me.fglist.Row, 0) = CStr(Not Me.fglist.TextMatrix(Me.fglist.Row, 0))
+			Me.fglist.TextMatrix(Me.fglist.Row, 0) = CStr(Not CBool(Me.fglist.TextMatrix(Me.fglist.Row, 0)))
 			Call CommitRestoreValid()
 		End If
 	End Sub
