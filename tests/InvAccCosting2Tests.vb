@@ -129,7 +129,7 @@ Public Class InvAccCosting2Tests
 
     ' The last rate change (100 back to 90) is taken back and the lines priced at it without voucher priced again; then the receipt and
     ' the delivery get their balanced vouchers on their own dates and leave the list.
-    <Fact(Skip:="unfinished: as above for the undo button; the vouchers were not issued in the last run")>
+    <Fact>
     Public Sub StandardPricedReceiptsGetTheirVouchersAfterTheLastChangeIsTakenBack()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9723, 97221)
