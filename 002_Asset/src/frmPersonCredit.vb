@@ -115,7 +115,7 @@ Friend Class frmPersonCredit
 
     Private Sub txtDetailClass_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtDetailClass.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
-        cmbDetailClass.SelectedValue = txtDetailClass.Text
+        cmbDetailClass.SelectedValue = CInt(Val(txtDetailClass.Text)) ' the class code is an int: Mono's combo matches the value by its type
         If cmbDetailClass.SelectedIndex = -1 Then
             txtDetailClass.Text = ""
         Else
