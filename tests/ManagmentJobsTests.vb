@@ -4,7 +4,7 @@ Imports Xunit
 ' 017_Managment from the ribbon's "مديريت" tab: the settings tree and the method tree, whose methods are added and edited through frmMethodEdit.
 Public Class ManagmentJobsTests
     ' Right-clicks Node on the tree as the user does before opening its menu.
-    Private Shared Sub RightClicked(ByVal Tree As TreeView, ByVal Node As TreeNode)
+    Friend Shared Sub RightClicked(ByVal Tree As TreeView, ByVal Node As TreeNode)
         Members.Invoke(Tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0))
     End Sub
 

@@ -389,6 +389,7 @@ Friend Class frmMethodEdit
                 PubFormChild.TreeView1.SelectedNode = Node
                 PubFormChild.TreeView1.Refresh()
                 State_ = 3
+                cNode_Key = RSi.Rows(0)("id") : pNode_ = Node ' a next save modifies the method just added, not its parent
                 GCode.Tag = GCode.Text
 
                 MsgBox(".اطلاعات ثبت گرديد", MsgBoxStyle.Information)
