@@ -44,7 +44,7 @@ Public Class BuyConfigJobsTests
         Assert.Equal("1 77 دينار", Rows("Select BaseType, BaseCode, BaseDesc From G_Base Where BaseCode = 77"))
     End Sub
     ' Types a cell of a classic grid as a user does.
-    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+    Friend Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
         G.Select(Row, Col)
         If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
         G.EditText = Value

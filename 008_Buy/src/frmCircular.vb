@@ -303,13 +303,13 @@ Nextrow:
         Select Case CallType_
             Case JMPUB.Pub1.enmCircular.GoodinAward
                 HeaderSource.DataSource = UseX("GoodAwardH", , , "AId", , 200)
-                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", XArefId)
             Case JMPUB.Pub1.enmCircular.GoodinAwardR
                 HeaderSource.DataSource = UseX("GoodAwardRH", , , "AId", , 200)
-                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", XArefId)
             Case JMPUB.Pub1.enmCircular.GoodinCredit
                 HeaderSource.DataSource = UseX("GoodCreditH", , , "AId", , 200)
-                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", txtAId.Text)
+                HeaderSource.CurrencyManager.Position = HeaderSource.Find("AId", XArefId)
         End Select
 
 
