@@ -32,4 +32,29 @@ Public Class BuyConfigJobs2Tests
         Assert.Equal(Id, CInt(TestDb.Scalar("Select Max(AId) From GoodAwardH")))
         Assert.Equal(55, CInt(TestDb.Scalar("Select Aref From GoodAwardH Where AId = " & Id)))
     End Sub
+    ' A user type added to system 1's list, renamed, then deleted with the Delete key; a type code given twice is refused on leaving the row.
+    <Fact>
+    Public Sub UserTypeIsAddedRenamedAndDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Z_UserType Where UserTypeCode = 91")
+               End Sub)
+        Dim Kept = Function() BuyConfigJobsTests.Rows("Select SysCode, UserTypeCode, UserTypeDesc From Z_UserType Where UserTypeCode = 91")
+        AssetJobsTests.Screen("پيكربندي", "انواع كاربران", Sub(F)
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "fgList")
+            Assert.Equal("سيستم فروش", AssetJobsTests.Box(Of ComboBox)(F, "DataSysID").Text)
+            Dim R = G.Rows - 1
+            BuyConfigJobsTests.Typed(G, R, 1, "91")
+            BuyConfigJobsTests.Typed(G, R, 2, "نوع آزمون")
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+            Assert.Equal("1 91 نوع آزمون", Kept())
+            BuyConfigJobsTests.Typed(G, R, 2, "نوع آزمون دوم")
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+            Assert.Equal("1 91 نوع آزمون دوم", Kept())
+            G.Row = R
+            Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+        End Sub)
+        Assert.Equal("", Kept())
+    End Sub
 End Class

@@ -11,7 +11,7 @@ Public Class BuyConfigJobsTests
         Return Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.FullName = FullName)
     End Function
 
-    Private Shared Function Rows(ByVal Sql As String) As String
+    Friend Shared Function Rows(ByVal Sql As String) As String
         Return String.Join(" | ", SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray.Select(Function(V) Convert.ToString(V)))))
     End Function
 

@@ -142,7 +142,7 @@ L1:
         Dim DT As DataTable
         DT = JMPUB.SQLLib.UseX("z_systems", "", Nothing, "", 0, 200, False, 3600)
         DataSysID.DataSource = DT
-        DataSysID.SelectedValue = CStr(1)
+        DataSysID.SelectedValue = CShort(1)
 
         JMPUB.Tools.ReportFGOLE("Z_vwUserType", fgList, "syscode=" & DataSysID.SelectedValue, False, True, False, -1, 1, Nothing, "")
 
