@@ -57,4 +57,48 @@ Public Class BuyConfigJobs2Tests
         End Sub)
         Assert.Equal("", Kept())
     End Sub
+    ' Rights given to a user type on the rights screen are what the program reads for its users; a user with no type in the system is refused at login,
+    ' and so is one of a type that has no branch.
+    <Fact>
+    Public Sub RightsGivenToAUserTypeAreReadAndALoginWithoutTheSystemIsRefused()
+        Dim Clean = "Delete From Z_UserAccess Where UserTypeCode = 92 Delete From Z_Usersys Where UserCode = 93 Delete From Z_UserType Where UserTypeCode = 92 Delete From Z_Users Where UserCode = 93"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX(Clean & " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (93, N'كاربر حقوق', N'test22', N'')" &
+                                   " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 92, N'نوع حقوق')")
+               End Sub)
+        Dim Ops = SQLLib.SelectX("Select OpCode From dbo.Z_UserAcessTable(3, 92)").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).ToList
+        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
+            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
+            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
+            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = 92)
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
+            Assert.Equal(Ops, Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.get_TextMatrix(R, 0)).ToList)
+            G.Row = 1
+            For Each Chk In {"chkRead", "chkWrite"}
+                Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, Chk), "OnClick", EventArgs.Empty)
+            Next
+            Assert.Equal({"تغييرات ثبت شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdPost")))
+        End Sub)
+        Ui.Run(Sub()
+                   InvAcc.DevTools.CloseConnection()
+                   Pub1.SystemID = 3
+                   Pub1.objConnect.SetUserId = "test22"
+                   Pub1.objConnect.SetPass = ""
+                   Dim Result As Short
+                   Assert.Equal({"كاربر حقوق  به  اين سيستم دسترسي ندارد"}, Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+                   Assert.NotEqual(1S, Result)
+                   SQLLib.ExecuteX("Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 92, 93)")
+                   InvAcc.DevTools.CloseConnection()
+                   Assert.Equal({"كاربر حقوق  به هیچ انبار یا شعبه ای در این سیستم دسترسی ندارد"}, Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+                   Assert.NotEqual(1S, Result)
+                   InvAcc.DevTools.CloseConnection()
+                   TestDb.LoggedIn()
+                   Assert.True(UserAccess.AccessRight(93, 3, CInt(Ops(0))).IsWrite)
+                   Assert.False(UserAccess.AccessRight(93, 3, CInt(Ops(1))).IsRead)
+                   Assert.True(Tools.MenuAccess(93, 3, CInt(Ops(0))))
+                   SQLLib.ExecuteX(Clean)
+               End Sub)
+    End Sub
 End Class

@@ -344,14 +344,14 @@ L1:
 		' The flag is reset here as well, in case the KeyUp for Ctrl went to another control.
 		ControlPressed = False
 		cmdPost.Enabled = False
-		' Only the header row is kept.
-		flxAccess.Rows = 1
 		chkRead.CheckState = System.Windows.Forms.CheckState.Unchecked
 		chkWrite.CheckState = System.Windows.Forms.CheckState.Unchecked
 		chkDel.CheckState = System.Windows.Forms.CheckState.Unchecked
 		chkMod.CheckState = System.Windows.Forms.CheckState.Unchecked
 		chkReadAll.CheckState = System.Windows.Forms.CheckState.Unchecked
 		chkWriteAll.CheckState = System.Windows.Forms.CheckState.Unchecked
+		' Only the header row is kept; after the boxes above, whose handlers write into the current row.
+		flxAccess.Rows = 1
 		flxAccess.Enabled = False
 		chkRead.Enabled = False
 		chkWrite.Enabled = False

@@ -120,7 +120,8 @@ namespace C1.Win.C1FlexGrid.Classic
         public Indexed<int> RowOutlineLevel { get; }
 
         public string get_TextMatrix(int r, int c) => GetDataDisplay(r, c);
-        public void set_TextMatrix(int r, int c, object v) { if (!SetData(r, c, v, true)) SetData(r, c, v, false); }
+        // TextMatrix is text: an enum (a CheckState) given by VB arrives as its number, as VB's conversion to String gives it.
+        public void set_TextMatrix(int r, int c, object v) { if (v is Enum) v = Convert.ToInt64(v).ToString(); if (!SetData(r, c, v, true)) SetData(r, c, v, false); }
         public double get_ValueMatrix(int r, int c)
         {
             var v = GetData(r, c);
