@@ -3,7 +3,7 @@ Imports Xunit
 
 ' 008_Buy ("خريد") and 014_Config ("پيكربندي"), further jobs.
 Public Class BuyConfigJobs2Tests
-    ' A new sales circular saved is shown under its own number; saved again, it is updated and no other circular is added.
+    ' Two new sales circulars saved are each shown under their own number; the second saved again is updated and no other circular is added.
     <Fact>
     Public Sub SalesCircularSavedIsShownAndSavedAgainUnderItsNumber()
         Ui.Run(Sub()
@@ -31,6 +31,8 @@ Public Class BuyConfigJobs2Tests
         End Sub)
         Assert.Equal(Id, CInt(TestDb.Scalar("Select Max(AId) From GoodAwardH")))
         Assert.Equal(55, CInt(TestDb.Scalar("Select Aref From GoodAwardH Where AId = " & Id)))
+        ' The two circulars would otherwise be in force for the sales tests that run later.
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodAward Where AId >= " & (Id - 1) & " Delete From GoodAwardH Where AId >= " & (Id - 1)))
     End Sub
     ' A user type added to system 1's list, renamed, then deleted with the Delete key; a type code given twice is refused on leaving the row.
     <Fact>
