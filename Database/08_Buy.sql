@@ -23,16 +23,27 @@ CREATE TABLE GoodPicture (
 GO
 -- Class of a goods category (GoodCategory is made by a later script).
 CREATE FUNCTION dbo.G_fnCatClass (@CatCode int)
-RETURNS smallint
+RETURNS int
 AS
 BEGIN
     RETURN (SELECT CatclassCode FROM GoodCategory WHERE CatCode = @CatCode)
 END
 GO
+-- A good's feature values (Spec1..15 by its category's SpecDesc flags) and its extra numbers, date and texts (frmGood).
+CREATE TABLE GoodCompInfo (
+    GoodCode nvarchar(30) NOT NULL PRIMARY KEY,
+    Spec1 nvarchar(100) NULL, Spec2 nvarchar(100) NULL, Spec3 nvarchar(100) NULL, Spec4 nvarchar(100) NULL, Spec5 nvarchar(100) NULL,
+    Spec6 nvarchar(100) NULL, Spec7 nvarchar(100) NULL, Spec8 nvarchar(100) NULL, Spec9 nvarchar(100) NULL, Spec10 nvarchar(100) NULL,
+    Spec11 nvarchar(100) NULL, Spec12 nvarchar(100) NULL, Spec13 nvarchar(100) NULL, Spec14 nvarchar(100) NULL, Spec15 nvarchar(100) NULL,
+    OtherN1 float NULL, OtherN2 float NULL, OtherD1 nvarchar(10) NULL,
+    OtherT1 nvarchar(100) NULL, OtherT2 nvarchar(100) NULL, OtherT3 nvarchar(100) NULL, OtherT4 nvarchar(100) NULL,
+    OtherT5 nvarchar(100) NULL, OtherT6 nvarchar(100) NULL, OtherT7 nvarchar(100) NULL, OtherT8 nvarchar(100) NULL
+)
+GO
 CREATE VIEW GoodV
 AS
-SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode, g.BatchFlag
-FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode, g.BatchFlag, ci.Spec8
+FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID LEFT JOIN GoodCompInfo ci ON ci.GoodCode = g.GoodCode
 GO
 -- The parts of a delimited list, one row each.
 CREATE FUNCTION fnSplitString (@List nvarchar(max), @Delimiter nvarchar(5))

@@ -61,7 +61,7 @@ INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (
 INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (6, N'گروه مشتریان', 2)
 GO
 CREATE TABLE S_PromotionHeader (
-    PromotionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PromotionID int NOT NULL PRIMARY KEY,
     PromotionName nvarchar(200) NULL,
     SupplierID int NULL,
     StartDate nvarchar(10) NULL,
@@ -342,13 +342,17 @@ CREATE TABLE S_PromotionConditions (
     Amount float NULL,
     CalculateID int NULL,
     RatioID int NULL,
-    ConStatus int NULL
+    ConStatus int NULL,
+    ConSelective int NULL,
+    ConStatusLog nvarchar(100) NULL
 )
 GO
 CREATE TABLE S_PromotionConditionBasket (
+    RegID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ConditionID int NOT NULL,
     GoodCode nvarchar(30) NOT NULL,
-    PRIMARY KEY (ConditionID, GoodCode)
+    Amount float NULL,
+    UNIQUE (ConditionID, GoodCode)
 )
 GO
 -- Prizes and discounts given to an order (OrderID), kept on its approval (OrderOkID) and its invoice (FactType/FinancYear/FactNo).
@@ -826,4 +830,76 @@ BEGIN
         DELETE FROM Fact WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo
         SET @OK = 1
     END
+END
+GO
+-- Who a promotion is for: centres (PGroupID 1, PCode an InvCode) or detail accounts of the other groups (visitors, customers...).
+CREATE TABLE S_PromotionPermision (
+    RegID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PromotionID int NOT NULL,
+    PGroupID int NOT NULL,
+    PCode int NOT NULL
+)
+GO
+-- 011 promotions (FrmPromotionEntry, FrmPromotionConditionEntry, FrmPromotionPrizeEntry / ...SelectiveEntry): the goods picked in the
+-- lookup (ID, Value) and the prize rows a prize form sends.
+CREATE TYPE dbo.ProductTableValue AS TABLE (ID nvarchar(30) NULL, Value nvarchar(200) NULL)
+GO
+CREATE TYPE dbo.PromotionPrize AS TABLE (GoodCode nvarchar(30) NULL, PrizeAmount float NULL, PrizeAmountSupplier float NULL, PrizeQty float NULL, PrizeQtySupplier float NULL,
+    PrizePercent float NULL, PrizePercentSupplier float NULL, PrizePayment int NULL, PrizePaymentDaySupplier int NULL, PrizePaymentType int NULL, PrizeQtyType int NULL)
+GO
+-- A promotion's new condition (its first level, @LevelID): its kind (1 quantity, 2 value), reckoning (1 per line, 2 whole invoice) and amount; @ConditionID returned.
+CREATE PROCEDURE S_Ins_PromotionCondition
+    @PromotionID int, @ConditionType int, @CalculateID int, @OK int OUTPUT, @Amount bigint, @LevelID int, @ConditionID int OUTPUT,
+    @ErrorMessage nvarchar(300) OUTPUT, @RatioID int, @ConSelective int
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF NOT EXISTS (SELECT 1 FROM S_PromotionHeader WHERE PromotionID = @PromotionID AND ISNULL(PromotionStatus, 0) = 0)
+    BEGIN
+        SET @ErrorMessage = N'بخشنامه ثبت نشده یا تایید شده است'
+        RETURN
+    END
+    INSERT INTO S_PromotionConditions (PromotionID, LevelID, ConditionType, Amount, CalculateID, RatioID, ConStatus, ConSelective)
+    VALUES (@PromotionID, @LevelID, @ConditionType, @Amount, @CalculateID, @RatioID, 0, @ConSelective)
+    SET @ConditionID = SCOPE_IDENTITY()
+    SET @OK = 1
+END
+GO
+-- The goods picked (@dtProd) put in condition @ConditionID's basket; goods already in it are left.
+CREATE PROCEDURE S_Ins_PromotionConditionBasket @dtProd dbo.ProductTableValue READONLY, @ConditionID int, @OK int OUTPUT
+AS
+BEGIN
+    SET @OK = 0
+    IF NOT EXISTS (SELECT 1 FROM S_PromotionConditions WHERE ConditionID = @ConditionID) RETURN
+    INSERT INTO S_PromotionConditionBasket (ConditionID, GoodCode, Amount)
+    SELECT DISTINCT @ConditionID, LTRIM(RTRIM(t.ID)), 0 FROM @dtProd t
+    WHERE NOT EXISTS (SELECT 1 FROM S_PromotionConditionBasket b WHERE b.ConditionID = @ConditionID AND b.GoodCode = LTRIM(RTRIM(t.ID)))
+    SET @OK = 1
+END
+GO
+-- A prize (@PrizeType 1 taken always, 2/3 chosen, 4 of a selective level) of condition @ConditionID's level @LevelID with its rows (@dtPrize).
+CREATE PROCEDURE S_Ins_PromotionPrize
+    @dtPrize dbo.PromotionPrize READONLY, @ConditionID int, @PrizeType int, @OK int OUTPUT, @LevelID int, @PromotionID int
+AS
+BEGIN
+    DECLARE @PrizeID int
+    SET @OK = 0
+    IF NOT EXISTS (SELECT 1 FROM S_PromotionConditions WHERE ConditionID = @ConditionID AND PromotionID = @PromotionID) OR NOT EXISTS (SELECT 1 FROM @dtPrize) RETURN
+    INSERT INTO S_PromotionPrizeHeader (ConditionID, LevelID, PrizeType) VALUES (@ConditionID, @LevelID, @PrizeType)
+    SET @PrizeID = SCOPE_IDENTITY()
+    INSERT INTO S_PromotionPrizeDetails (PrizeID, GoodCode, PrizeQty, PrizeQtyType, PrizeQtySupplier, PrizeAmount, PrizeAmountSupplier, PrizePercent, PrizePercentSupplier,
+        PrizePaymentDay, PrizePaymentDaySupplier, PrizePaymenttype, PrizeDefault)
+    SELECT @PrizeID, NULLIF(LTRIM(RTRIM(GoodCode)), '-1'), PrizeQty, PrizeQtyType, PrizeQtySupplier, PrizeAmount, PrizeAmountSupplier, PrizePercent, PrizePercentSupplier,
+        PrizePayment, PrizePaymentDaySupplier, PrizePaymentType, 0
+    FROM @dtPrize
+    SET @OK = 1
+END
+GO
+-- The financial year (A_FinancYearInf) that date number @Date falls in.
+CREATE FUNCTION dbo.getFinancYear (@Date int)
+RETURNS nvarchar(4)
+AS
+BEGIN
+    RETURN (SELECT TOP 1 FinancYear FROM A_FinancYearInf WHERE @Date BETWEEN StartDate AND EndDate ORDER BY FinancYear DESC)
 END

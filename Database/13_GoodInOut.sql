@@ -490,3 +490,12 @@ SELECT CASE WHEN EXISTS (SELECT 1 FROM GoodRecDlv WHERE InvCode = @InvCode AND R
             WHEN EXISTS (SELECT 1 FROM GoodRecDlv WHERE InvCode = @InvCode AND RDType = 2 AND FinancYear > @FinancYear AND BaseYear = @FinancYear) THEN 12
             ELSE 0 END AS Mode
 GO
+-- 011's order entry: stock of each good in each warehouse and year by its batches' expiry band (G_GoodBatch.ExpireType; 0 none), from the vouchers' rows.
+CREATE VIEW GoodStock_TypeExp
+AS
+SELECT h.FinancYear, h.InvCode, d.GoodCode, CAST(ISNULL(b.ExpireType, 0) AS int) AS TypeExp,
+       CAST(SUM((-2 * h.RDType + 3) * d.Amount) AS decimal(18, 3)) AS Stock, CAST(0 AS decimal(18, 3)) AS secondUnitStock,
+       CAST(SUM((-2 * h.RDType + 3) * ISNULL(d.Price, 0)) AS decimal(18, 2)) AS Price
+FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+LEFT JOIN G_GoodBatch b ON b.FinancYear = ISNULL(d.BatchYear, h.FinancYear) AND b.GoodCode = d.GoodCode AND b.BatchNo = d.BatchNo
+GROUP BY h.FinancYear, h.InvCode, d.GoodCode, ISNULL(b.ExpireType, 0)

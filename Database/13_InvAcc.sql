@@ -60,17 +60,6 @@ GO
 -- Class 4: the fixed assets' goods (002_Asset lists their names from the categories of this class); no screen adds a class.
 INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (4, N'اموال و دارايي ثابت')
 GO
--- A good's feature values (Spec1..15 by its category's SpecDesc flags) and its extra numbers, date and texts (frmGood).
-CREATE TABLE GoodCompInfo (
-    GoodCode nvarchar(30) NOT NULL PRIMARY KEY,
-    Spec1 nvarchar(100) NULL, Spec2 nvarchar(100) NULL, Spec3 nvarchar(100) NULL, Spec4 nvarchar(100) NULL, Spec5 nvarchar(100) NULL,
-    Spec6 nvarchar(100) NULL, Spec7 nvarchar(100) NULL, Spec8 nvarchar(100) NULL, Spec9 nvarchar(100) NULL, Spec10 nvarchar(100) NULL,
-    Spec11 nvarchar(100) NULL, Spec12 nvarchar(100) NULL, Spec13 nvarchar(100) NULL, Spec14 nvarchar(100) NULL, Spec15 nvarchar(100) NULL,
-    OtherN1 float NULL, OtherN2 float NULL, OtherD1 nvarchar(10) NULL,
-    OtherT1 nvarchar(100) NULL, OtherT2 nvarchar(100) NULL, OtherT3 nvarchar(100) NULL, OtherT4 nvarchar(100) NULL,
-    OtherT5 nvarchar(100) NULL, OtherT6 nvarchar(100) NULL, OtherT7 nvarchar(100) NULL, OtherT8 nvarchar(100) NULL
-)
-GO
 -- Goods import mapping (frmGood): row 0 holds Good field names, row 1 their captions, column by column of the imported sheet.
 CREATE TABLE GoodImport (
     RowNo int NOT NULL PRIMARY KEY,

@@ -6,7 +6,7 @@ Imports ZenriRia.DistributionSystem.Sales
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
     ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups).
-    Private Shared Sub Parties()
+    Friend Shared Sub Parties()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 = 9401)" &
@@ -27,29 +27,29 @@ Public Class ZenriRiaJobsTests
                End Sub)
     End Sub
 
-    Private Shared Function Rows(ByVal Sql As String) As String()
+    Friend Shared Function Rows(ByVal Sql As String) As String()
         Dim R As String() = Nothing
         Ui.Run(Sub() R = SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(D) String.Join(" ", D.ItemArray)).ToArray)
         Return R
     End Function
 
     ' The screen of ribbon button Button on tab "پخش", as T.
-    Private Shared Sub Screen(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
+    Friend Shared Sub Screen(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
         MainTests.FromRibbon("پخش", Button, Sub(F) Check(CType(F, T)))
     End Sub
 
     ' Clicks the form's button or menu item Name.
-    Private Shared Sub Click(ByVal F As Form, ByVal Name As String)
+    Friend Shared Sub Click(ByVal F As Form, ByVal Name As String)
         Members.Field(F, Name).PerformClick()
     End Sub
 
     ' The buttons a dialog builds in code, by their text.
-    Private Shared Function Btn(ByVal C As Control, ByVal Text As String) As Button
+    Friend Shared Function Btn(ByVal C As Control, ByVal Text As String) As Button
         Return If(TypeOf C Is Button AndAlso C.Text = Text, CType(C, Button), C.Controls.Cast(Of Control).Select(Function(X) Btn(X, Text)).FirstOrDefault(Function(B) B IsNot Nothing))
     End Function
 
     ' The code Id ticked and taken in the lookup (FrmShowDataSelector) that button B opens.
-    Private Shared Sub Pick(ByVal B As Button, ByVal Id As String)
+    Friend Shared Sub Pick(ByVal B As Button, ByVal Id As String)
         Dialogs.Answering(Of ZenriRia.UC.FrmShowDataSelector)(Sub() B.PerformClick(),
             Sub(D)
                 Dim G = CType(Members.Field(D, "gridEX1"), Janus.Windows.GridEX.GridEX)
@@ -60,7 +60,7 @@ Public Class ZenriRiaJobsTests
     End Sub
 
     ' A new order of 9401 at centre 1 with its lines (good, quantity, fee) entered in the sales manager; the messages it gave.
-    Private Shared Function NewOrder(ByVal M As FrmSalesManager, ParamArray Lines()() As Object) As List(Of String)
+    Friend Shared Function NewOrder(ByVal M As FrmSalesManager, ParamArray Lines()() As Object) As List(Of String)
         Dim Msgs As List(Of String) = Nothing
         Dialogs.Answering(Of FrmOrderEntry)(Sub() Click(M, "radMenuItem2"),
                                             Sub(E)
@@ -76,7 +76,7 @@ Public Class ZenriRiaJobsTests
     End Function
 
     ' An order of 9401 with 3 x Z9401 and 2 x Z9402 entered, approved and invoiced in the sales manager; returns the invoice's FactNo.
-    Private Shared Function Invoiced() As Integer
+    Friend Shared Function Invoiced() As Integer
         Screen(Of FrmSalesManager)("مديريت فروش",
             Sub(M)
                 NewOrder(M, {"Z9401", 3D, 1000D}, {"Z9402", 2D, 2000D})

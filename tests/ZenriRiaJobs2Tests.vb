@@ -1,0 +1,137 @@
+Imports JMPUB
+Imports Xunit
+Imports ZenriRia
+Imports ZenriRia.DistributionSystem.Commercial
+Imports ZenriRia.DistributionSystem.Sales
+Imports J = Tests.ZenriRiaJobsTests
+
+' 011's "پخش" screens, continued: promotions and the prize they give on an order, quotas, the pro-forma, reports.
+Public Class ZenriRiaJobs2Tests
+    ' ZenriRiaJobsTests' parties, with supplier 9411 (class 95) whose group 9411 holds Z9401/Z9402, a price of Z9401 and 10 of it received at centre 1; no promotion of 9411 left.
+    Private Shared Sub Parties()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From S_SalesPromotion Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411)" &
+                                   " Delete From S_PromotionPrizeDetails Where PrizeID In (Select PrizeID From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411)))" &
+                                   " Delete From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
+                                   " Delete From S_PromotionConditionBasket Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
+                                   " Delete From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Delete From S_PromotionHeader Where SupplierID = 9411" &
+                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDNo = 9411 And RDType = 1) Delete From GoodRecDlvH Where RDNo = 9411 And RDType = 1" &
+                                   " Delete From GoodPriceType Where PId = 9411 Delete From GoodPriceTypeH Where PId = 9411 Delete From GoodGroup Where GID = 9411" &
+                                   " Delete From CompanyPersonIdent Where CompanyCode = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
+               End Sub)
+        J.Parties()
+        Ui.Run(Sub()
+                   SQLLib.ExecuteX("If Not Exists (Select 1 From A_DetailClass Where ClassCode = 95) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'تامين كنندگان پخش', 11)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9411)" &
+                                   " Insert Into GoodGroup (GID, GName, Capacity) Values (9411, N'گروه پخش', 9411) Update Good Set GID = 9411, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " If Not Exists (Select 1 From GoodCategory Where CatCode = 11) Insert Into GoodCategory (CatCode, CatName) Values (11, N'محصولات')" &
+                                   " Update GoodCategory Set CatclassCode = 1 Where CatCode = 11 And CatclassCode Is Null" &
+                                   " Insert Into GoodPriceTypeH (PId, FromDate) Values (9411, " & DateConvert.DtoN("1405/01/01") & ") Insert Into GoodPriceType (PId, GoodCode, Psprice) Values (9411, N'Z9401', 1000)" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9411, 101, " & DateConvert.DtoN("1405/01/11") & ", N'1405/01/11')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9411, 1, N'Z9401', 10 From GoodRecDlvH Where RDType = 1 And RDNo = 9411")
+               End Sub)
+    End Sub
+
+    ' Runs Act and answers Yes (the first button) to each question it asks; the other message boxes are closed; the texts shown.
+    Private Shared Function Yes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
+                                    Dim Fld = F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                    Texts.Add(If(Fld Is Nothing, F.Text, CStr(Fld.GetValue(F))))
+                                    Dim B = F.Controls.OfType(Of Button).ToList
+                                    If B.Count = 1 Then F.Close() Else B.First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    ' Pumps the screen's messages until its background load has given its grid back.
+    Private Shared Sub Loaded(ByVal G As Control)
+        Dim Until = Now.AddSeconds(20)
+        Do Until G.Enabled OrElse Now > Until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+    End Sub
+
+    ' A promotion (ليست جوايز و تخفيفات, new) of supplier 9411: 2 or more of Z9401 on a line earn one Z9402 to be chosen; approved, an order of 3 x Z9401
+    ' offers it in the prize-choice dialog and the order keeps the prize ticked there. A condition without its amount is refused first.
+    <Fact>
+    Public Sub PromotionGivesTheChosenPrizeOnAnOrder()
+        Parties()
+        J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
+            Sub(H)
+                Dialogs.Answering(Of FrmPromotionEntry)(Sub() J.Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "UCSupplier"), UCSelector).ID = "9411"
+                        CType(Members.Field(E, "txtName"), Control).Text = "جايزه آزمون"
+                        CType(Members.Field(E, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                        CType(Members.Field(E, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
+                        Assert.Equal({"آیا برای ثبت مطمئن هستید؟"}, Yes(Sub() J.Click(E, "btnOk")))
+                        Dialogs.Answering(Of FrmPromotionConditionEntry)(Sub() J.Click(E, "btnNew"),
+                            Sub(C)
+                                Assert.Equal({"مقدار شرط را وارد کنید"}, Dialogs.Answering(Sub() J.Click(C, "btnOk")))
+                                CType(Members.Field(C, "txtConditionAmount"), Control).Text = "2"
+                                Assert.Empty(Dialogs.Answering(Sub() J.Click(C, "btnOk")))
+                                J.Pick(CType(Members.Field(C, "radButton2"), Button), "Z9401")
+                                CType(Members.Field(C, "rdbSelective"), RadioButton).Checked = True
+                                Dialogs.Answering(Of FrmPromotionPrizeSelectiveEntry)(Sub() J.Click(C, "btnNew"),
+                                    Sub(P)
+                                        CType(Members.Field(P, "UCProd"), UCSelector).ID = "Z9402"
+                                        CType(Members.Field(P, "chkQty"), CheckBox).Checked = True
+                                        CType(Members.Field(P, "txtQtyA"), TextBox).Text = "1"
+                                        Assert.Empty(Dialogs.Answering(Sub() J.Click(P, "radButton1")))
+                                        J.Click(P, "radButton7")
+                                    End Sub)
+                                C.Close()
+                            End Sub)
+                        E.Close()
+                    End Sub)
+                Dim G = CType(Members.Field(H, "gridPromotion"), Janus.Windows.GridEX.GridEX)
+                Loaded(G)
+                CType(Members.Field(H, "comboBox1"), ComboBox).SelectedIndex = 1
+                J.Click(H, "radMenuItem1")
+                Loaded(G)
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("SupplierID").Value) = "9411")
+                Yes(Sub() J.Click(H, "radMenuItem7"))
+                Loaded(G)
+            End Sub)
+        Assert.Equal({"1 2 Z9401 2 Z9402 1"}, J.Rows("Select h.PromotionStatus, c.Amount, b.GoodCode, p.PrizeType, d.GoodCode, d.PrizeQty From S_PromotionHeader h Join S_PromotionConditions c On c.PromotionID = h.PromotionID" &
+                                                    " Join S_PromotionConditionBasket b On b.ConditionID = c.ConditionID Join S_PromotionPrizeHeader p On p.ConditionID = c.ConditionID Join S_PromotionPrizeDetails d On d.PrizeID = p.PrizeID Where h.SupplierID = 9411"))
+        Dim Offered As String() = Nothing
+        J.Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),
+                    Sub(E)
+                        E.DSID = "1" : E.Customer = "9401" : E.VisitorID = "9402"
+                        Dim P = CType(Members.Field(E, "gridProd"), Janus.Windows.GridEX.GridEX)
+                        P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) Convert.ToString(P.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                        Dialogs.Answering(Of Form)(Sub() Members.Invoke(P, "OnDoubleClick", EventArgs.Empty),
+                            Sub(D)
+                                If TypeOf D Is FrmOrderProdEntry Then
+                                    CType(Members.Field(D, "txtQty1"), TextBox).Text = "3"
+                                    J.Click(D, "btnOk")
+                                ElseIf TypeOf D Is FrmPrizeSelect Then
+                                    Dim T = D.Controls.OfType(Of DataGridView).Single
+                                    Offered = T.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("GoodCode").Value & " " & R.Cells("ProQty").Value)).ToArray
+                                    T.Rows(0).Cells("Selected").Value = True
+                                    J.Btn(D, "تایید").PerformClick()
+                                End If
+                            End Sub)
+                        Dialogs.Answering(Sub() J.Click(E, "btnOk"))
+                        E.Close()
+                    End Sub)
+            End Sub)
+        Assert.Equal({"Z9402 1"}, Offered)
+        Assert.Equal({"Z9402 1"}, J.Rows("Select s.GoodCode, s.ProQty From S_SalesPromotion s Join GRDBHeader h On h.idGRDB = s.OrderID Where h.DetailCode1 = 9401"))
+    End Sub
+End Class
