@@ -138,9 +138,11 @@ CREATE TABLE S_SaleLimitationGoodCode (
 )
 GO
 CREATE TABLE S_SalesLimitationDetails (
+    LimitDetailID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     LimitID int NOT NULL,
     PCode nvarchar(20) NOT NULL,
-    PGroupID int NOT NULL
+    PGroupID int NOT NULL,
+    PName nvarchar(200) NULL
 )
 GO
 CREATE TABLE GoodCreditH (
@@ -902,4 +904,78 @@ RETURNS nvarchar(4)
 AS
 BEGIN
     RETURN (SELECT TOP 1 FinancYear FROM A_FinancYearInf WHERE @Date BETWEEN StartDate AND EndDate ORDER BY FinancYear DESC)
+END
+GO
+-- 011 quotas (FrmLimitationGoodSaleEntry): who the quota is for (a centre, visitor, customer or customer group code of group PGroupID) and the goods.
+CREATE TYPE dbo.PCodeLimitationTable AS TABLE (PCode nvarchar(20) NULL, PGroupID int NULL, PName nvarchar(200) NULL)
+GO
+-- A new quota, active: at most @LimitAmount of each good of @dtGoodCode per invoice line, day, month or the whole period (@LimitType 1-4)
+-- for each of @dtPCode from @StartDate to @EndDate; refused without goods or without anyone it is for.
+CREATE PROCEDURE S_Ins_SaleLimitation
+    @dtPCode dbo.PCodeLimitationTable READONLY, @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @UserCode int, @dtGoodCode dbo.ProductID READONLY,
+    @StartDate nvarchar(10), @EndDate nvarchar(10), @LimitAmount int, @LimitType int
+AS
+BEGIN
+    DECLARE @LimitID int
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF NOT EXISTS (SELECT 1 FROM @dtGoodCode) SET @ErrorMessage = N'کالا انتخاب نشده است'
+    ELSE IF NOT EXISTS (SELECT 1 FROM @dtPCode) SET @ErrorMessage = N'مشمولین سهمیه انتخاب نشده اند'
+    IF @ErrorMessage <> '' RETURN
+    INSERT INTO S_SalesLimitation (StartDate, EndDate, LimitAmount, LimitType, LimitStatus, UserCode) VALUES (@StartDate, @EndDate, @LimitAmount, @LimitType, 1, @UserCode)
+    SET @LimitID = SCOPE_IDENTITY()
+    INSERT INTO S_SaleLimitationGoodCode (LimitID, GoodCode) SELECT DISTINCT @LimitID, LTRIM(RTRIM(GoodCode)) FROM @dtGoodCode
+    INSERT INTO S_SalesLimitationDetails (LimitID, PCode, PGroupID, PName) SELECT DISTINCT @LimitID, LTRIM(RTRIM(PCode)), PGroupID, PName FROM @dtPCode
+    SET @OK = 1
+END
+GO
+-- 011 customer requests printed as a pro-forma without stock control (FrmOrderTempHeader / FrmOrderTempEntry): requests (TypeNo 1805) and their lines, kept apart from orders.
+CREATE TABLE GRDBHeaderTemp (
+    idGRDB int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    RDBaseNo int NOT NULL,
+    BaseDate int NULL,
+    StrDate nvarchar(10) NULL,
+    DetailCode1 int NULL,
+    DetailCode2 int NULL,
+    InvCode smallint NULL,
+    UserCode int NULL,
+    TGCode smallint NULL,
+    [time] nvarchar(8) NULL,
+    UNIQUE (TypeNo, FinancYear, RDBaseNo)
+)
+GO
+CREATE TABLE GoodRDBaseTemp (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    RDBaseNo int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    Amount float NULL,
+    Fee float NULL,
+    CompFlag bit NOT NULL DEFAULT 0
+)
+GO
+-- The pro-forma's rows (235047.rpt): the request's header, centre, customer and visitor with each line's good, quantity, fee and price.
+CREATE VIEW G_vwGRDB_BaseReptemp
+AS
+SELECT h.TypeNo, h.FinancYear, h.RDBaseNo, h.StrDate, h.BaseDate, h.InvCode, i.InvName, h.DetailCode1, c.DetailAccDesc AS CustomerName, h.DetailCode2, v.DetailAccDesc AS VisitorName,
+       h.TGCode, b.GoodCode, g.GoodName, g.CountUnit, b.Amount, b.Fee, b.Amount * b.Fee AS Price
+FROM GRDBHeaderTemp h JOIN GoodRDBaseTemp b ON b.TypeNo = h.TypeNo AND b.FinancYear = h.FinancYear AND b.RDBaseNo = h.RDBaseNo
+LEFT JOIN Inventory i ON i.InvCode = h.InvCode LEFT JOIN A_DetailAccIdent c ON c.DetailAccCode = h.DetailCode1
+LEFT JOIN A_DetailAccIdent v ON v.DetailAccCode = h.DetailCode2 LEFT JOIN Good g ON g.GoodCode = b.GoodCode
+GO
+-- Deletes request @RDBaseNo of the year of @OrderDate with its lines.
+CREATE PROCEDURE S_Del_OrderTemp @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @RDBaseNo int, @OrderDate nvarchar(10)
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    DELETE FROM GoodRDBaseTemp WHERE TypeNo = 1805 AND FinancYear = LEFT(@OrderDate, 4) AND RDBaseNo = @RDBaseNo
+    DELETE FROM GRDBHeaderTemp WHERE TypeNo = 1805 AND FinancYear = LEFT(@OrderDate, 4) AND RDBaseNo = @RDBaseNo
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'درخواست یافت نشد'
+    ELSE
+        SET @OK = 1
 END

@@ -9,14 +9,9 @@ Imports J = Tests.ZenriRiaJobsTests
 Public Class ZenriRiaJobs2Tests
     ' ZenriRiaJobsTests' parties, with supplier 9411 (class 95) whose group 9411 holds Z9401/Z9402, a price of Z9401 and 10 of it received at centre 1; no promotion of 9411 left.
     Private Shared Sub Parties()
+        NoPromotion()
         Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From S_SalesPromotion Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411)" &
-                                   " Delete From S_PromotionPrizeDetails Where PrizeID In (Select PrizeID From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411)))" &
-                                   " Delete From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
-                                   " Delete From S_PromotionConditionBasket Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
-                                   " Delete From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Delete From S_PromotionHeader Where SupplierID = 9411" &
-                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDNo = 9411 And RDType = 1) Delete From GoodRecDlvH Where RDNo = 9411 And RDType = 1" &
+                   SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDNo = 9411 And RDType = 1) Delete From GoodRecDlvH Where RDNo = 9411 And RDType = 1" &
                                    " Delete From GoodPriceType Where PId = 9411 Delete From GoodPriceTypeH Where PId = 9411 Delete From GoodGroup Where GID = 9411" &
                                    " Delete From CompanyPersonIdent Where CompanyCode = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
                End Sub)
@@ -30,6 +25,18 @@ Public Class ZenriRiaJobs2Tests
                                    " Insert Into GoodPriceTypeH (PId, FromDate) Values (9411, " & DateConvert.DtoN("1405/01/01") & ") Insert Into GoodPriceType (PId, GoodCode, Psprice) Values (9411, N'Z9401', 1000)" &
                                    " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9411, 101, " & DateConvert.DtoN("1405/01/11") & ", N'1405/01/11')" &
                                    " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9411, 1, N'Z9401', 10 From GoodRecDlvH Where RDType = 1 And RDNo = 9411")
+               End Sub)
+    End Sub
+
+    ' No promotion of supplier 9411 nor prize of an order of 9401 left (so no later order is offered its prize).
+    Private Shared Sub NoPromotion()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From S_SalesPromotion Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Or OrderID In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
+                                   " Delete From S_PromotionPrizeDetails Where PrizeID In (Select PrizeID From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411)))" &
+                                   " Delete From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
+                                   " Delete From S_PromotionConditionBasket Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
+                                   " Delete From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Delete From S_PromotionHeader Where SupplierID = 9411")
                End Sub)
     End Sub
 
@@ -68,70 +75,131 @@ Public Class ZenriRiaJobs2Tests
     <Fact>
     Public Sub PromotionGivesTheChosenPrizeOnAnOrder()
         Parties()
-        J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
+        Dim Offered As String() = Nothing, Kept As String() = Nothing
+        Try
+            J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
+                Sub(H)
+                    Dialogs.Answering(Of FrmPromotionEntry)(Sub() J.Click(H, "radMenuItem2"),
+                        Sub(E)
+                            CType(Members.Field(E, "UCSupplier"), UCSelector).ID = "9411"
+                            CType(Members.Field(E, "txtName"), Control).Text = "جايزه آزمون"
+                            CType(Members.Field(E, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                            CType(Members.Field(E, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
+                            Assert.Equal({"آیا برای ثبت مطمئن هستید؟"}, Yes(Sub() J.Click(E, "btnOk")))
+                            Dialogs.Answering(Of FrmPromotionConditionEntry)(Sub() J.Click(E, "btnNew"),
+                                Sub(C)
+                                    Assert.Equal({"مقدار شرط را وارد کنید"}, Dialogs.Answering(Sub() J.Click(C, "btnOk")))
+                                    CType(Members.Field(C, "txtConditionAmount"), Control).Text = "2"
+                                    Assert.Empty(Dialogs.Answering(Sub() J.Click(C, "btnOk")))
+                                    J.Pick(CType(Members.Field(C, "radButton2"), Button), "Z9401")
+                                    CType(Members.Field(C, "rdbSelective"), RadioButton).Checked = True
+                                    Dialogs.Answering(Of FrmPromotionPrizeSelectiveEntry)(Sub() J.Click(C, "btnNew"),
+                                        Sub(P)
+                                            CType(Members.Field(P, "UCProd"), UCSelector).ID = "Z9402"
+                                            CType(Members.Field(P, "chkQty"), CheckBox).Checked = True
+                                            CType(Members.Field(P, "txtQtyA"), TextBox).Text = "1"
+                                            Assert.Empty(Dialogs.Answering(Sub() J.Click(P, "radButton1")))
+                                            J.Click(P, "radButton7")
+                                        End Sub)
+                                    C.Close()
+                                End Sub)
+                            E.Close()
+                        End Sub)
+                    Dim G = CType(Members.Field(H, "gridPromotion"), Janus.Windows.GridEX.GridEX)
+                    Loaded(G)
+                    CType(Members.Field(H, "comboBox1"), ComboBox).SelectedIndex = 1
+                    J.Click(H, "radMenuItem1")
+                    Loaded(G)
+                    G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("SupplierID").Value) = "9411")
+                    Yes(Sub() J.Click(H, "radMenuItem7"))
+                    Loaded(G)
+                End Sub)
+            Assert.Equal({"1 2 Z9401 2 Z9402 1"}, J.Rows("Select h.PromotionStatus, c.Amount, b.GoodCode, p.PrizeType, d.GoodCode, d.PrizeQty From S_PromotionHeader h Join S_PromotionConditions c On c.PromotionID = h.PromotionID" &
+                                                        " Join S_PromotionConditionBasket b On b.ConditionID = c.ConditionID Join S_PromotionPrizeHeader p On p.ConditionID = c.ConditionID Join S_PromotionPrizeDetails d On d.PrizeID = p.PrizeID Where h.SupplierID = 9411"))
+            J.Screen(Of FrmSalesManager)("مديريت فروش",
+                Sub(M)
+                    Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),
+                        Sub(E)
+                            E.DSID = "1" : E.Customer = "9401" : E.VisitorID = "9402"
+                            Dim P = CType(Members.Field(E, "gridProd"), Janus.Windows.GridEX.GridEX)
+                            P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) Convert.ToString(P.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                            Dialogs.Answering(Of Form)(Sub() Members.Invoke(P, "OnDoubleClick", EventArgs.Empty),
+                                Sub(D)
+                                    If TypeOf D Is FrmOrderProdEntry Then
+                                        CType(Members.Field(D, "txtQty1"), TextBox).Text = "3"
+                                        J.Click(D, "btnOk")
+                                    ElseIf TypeOf D Is FrmPrizeSelect Then
+                                        Dim T = D.Controls.OfType(Of DataGridView).Single
+                                        Offered = T.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("GoodCode").Value & " " & R.Cells("ProQty").Value)).ToArray
+                                        T.Rows(0).Cells("Selected").Value = True
+                                        J.Btn(D, "تایید").PerformClick()
+                                    End If
+                                End Sub)
+                            Dialogs.Answering(Sub() J.Click(E, "btnOk"))
+                            E.Close()
+                        End Sub)
+                End Sub)
+            Kept = J.Rows("Select s.GoodCode, s.ProQty From S_SalesPromotion s Join GRDBHeader h On h.idGRDB = s.OrderID Where h.DetailCode1 = 9401")
+        Finally
+            NoPromotion()
+        End Try
+        Assert.Equal({"Z9402 1"}, Offered)
+        Assert.Equal({"Z9402 1"}, Kept)
+    End Sub
+
+    ' A quota (سهمیه بندی کالا, new): saved without goods it is refused; 5 of Z9401 per invoice line at centre 1 is saved active with its good and centre.
+    <Fact>
+    Public Sub QuotaIsSavedWithItsGoodAndCentre()
+        J.Parties()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From S_SalesLimitationDetails Where LimitID In (Select LimitID From S_SaleLimitationGoodCode Where GoodCode Like N'Z94%')" &
+                                     " Delete From S_SalesLimitation Where LimitID In (Select LimitID From S_SaleLimitationGoodCode Where GoodCode Like N'Z94%') Delete From S_SaleLimitationGoodCode Where GoodCode Like N'Z94%'"))
+        J.Screen(Of FrmLimitationGoodSaleHeader)("سهمیه بندی کالا",
             Sub(H)
-                Dialogs.Answering(Of FrmPromotionEntry)(Sub() J.Click(H, "radMenuItem2"),
-                    Sub(E)
-                        CType(Members.Field(E, "UCSupplier"), UCSelector).ID = "9411"
-                        CType(Members.Field(E, "txtName"), Control).Text = "جايزه آزمون"
-                        CType(Members.Field(E, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
-                        CType(Members.Field(E, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
-                        Assert.Equal({"آیا برای ثبت مطمئن هستید؟"}, Yes(Sub() J.Click(E, "btnOk")))
-                        Dialogs.Answering(Of FrmPromotionConditionEntry)(Sub() J.Click(E, "btnNew"),
-                            Sub(C)
-                                Assert.Equal({"مقدار شرط را وارد کنید"}, Dialogs.Answering(Sub() J.Click(C, "btnOk")))
-                                CType(Members.Field(C, "txtConditionAmount"), Control).Text = "2"
-                                Assert.Empty(Dialogs.Answering(Sub() J.Click(C, "btnOk")))
-                                J.Pick(CType(Members.Field(C, "radButton2"), Button), "Z9401")
-                                CType(Members.Field(C, "rdbSelective"), RadioButton).Checked = True
-                                Dialogs.Answering(Of FrmPromotionPrizeSelectiveEntry)(Sub() J.Click(C, "btnNew"),
-                                    Sub(P)
-                                        CType(Members.Field(P, "UCProd"), UCSelector).ID = "Z9402"
-                                        CType(Members.Field(P, "chkQty"), CheckBox).Checked = True
-                                        CType(Members.Field(P, "txtQtyA"), TextBox).Text = "1"
-                                        Assert.Empty(Dialogs.Answering(Sub() J.Click(P, "radButton1")))
-                                        J.Click(P, "radButton7")
-                                    End Sub)
-                                C.Close()
-                            End Sub)
-                        E.Close()
+                Dialogs.Answering(Of ZenriRia.DistributionSystem.FrmLimitationGoodSaleEntry)(Sub() J.Click(H, "radMenuItem2"),
+                    Sub(D)
+                        CType(Members.Field(D, "txtName"), Control).Text = "5"
+                        Assert.Equal({"آیا برای ثبت نهایی مطمئن هستید؟", "کالا انتخاب نشده است"}, Yes(Sub() J.Click(D, "btnOk")))
+                        CType(Members.Field(D, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                        CType(Members.Field(D, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
+                        CType(Members.Field(D, "cmbPGroup"), ComboBox).SelectedValue = 3
+                        J.Pick(CType(Members.Field(D, "uiButton5"), Button), "1")
+                        CType(Members.Field(D, "cmbType"), ComboBox).SelectedIndex = 0
+                        J.Pick(CType(Members.Field(D, "radButton2"), Button), "Z9401")
+                        Assert.Equal({"آیا برای ثبت نهایی مطمئن هستید؟"}, Yes(Sub() J.Click(D, "btnOk")))
                     End Sub)
-                Dim G = CType(Members.Field(H, "gridPromotion"), Janus.Windows.GridEX.GridEX)
-                Loaded(G)
-                CType(Members.Field(H, "comboBox1"), ComboBox).SelectedIndex = 1
-                J.Click(H, "radMenuItem1")
-                Loaded(G)
-                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("SupplierID").Value) = "9411")
-                Yes(Sub() J.Click(H, "radMenuItem7"))
-                Loaded(G)
             End Sub)
-        Assert.Equal({"1 2 Z9401 2 Z9402 1"}, J.Rows("Select h.PromotionStatus, c.Amount, b.GoodCode, p.PrizeType, d.GoodCode, d.PrizeQty From S_PromotionHeader h Join S_PromotionConditions c On c.PromotionID = h.PromotionID" &
-                                                    " Join S_PromotionConditionBasket b On b.ConditionID = c.ConditionID Join S_PromotionPrizeHeader p On p.ConditionID = c.ConditionID Join S_PromotionPrizeDetails d On d.PrizeID = p.PrizeID Where h.SupplierID = 9411"))
-        Dim Offered As String() = Nothing
-        J.Screen(Of FrmSalesManager)("مديريت فروش",
-            Sub(M)
-                Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),
+        Assert.Equal({"5.00 1 1 Z9401 1 3"}, J.Rows("Select l.LimitAmount, l.LimitType, l.LimitStatus, g.GoodCode, d.PCode, d.PGroupID From S_SalesLimitation l Join S_SaleLimitationGoodCode g On g.LimitID = l.LimitID" &
+                                                  " Join S_SalesLimitationDetails d On d.LimitID = l.LimitID Where g.GoodCode Like N'Z94%'"))
+    End Sub
+
+    ' A customer request (مدیریت درخواست های مشتری ..., new) without goods is refused; with 3 x Z9401 and 1 x Z9402 it is saved, listed for customer 9401 and printed as a pro-forma.
+    <Fact>
+    Public Sub RequestIsSavedListedAndPrintedAsAProForma()
+        Parties()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRDBaseTemp Where GoodCode Like N'Z94%' Delete From GRDBHeaderTemp Where DetailCode1 = 9401"))
+        J.Screen(Of FrmOrderTempHeader)("مدیریت درخواست های مشتری (چاپ پیش فاکتور بدون کنترل موجودی)",
+            Sub(H)
+                Dialogs.Answering(Of FrmOrderTempEntry)(Sub() J.Click(H, "radMenuItem2"),
                     Sub(E)
                         E.DSID = "1" : E.Customer = "9401" : E.VisitorID = "9402"
-                        Dim P = CType(Members.Field(E, "gridProd"), Janus.Windows.GridEX.GridEX)
-                        P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) Convert.ToString(P.GetRow(I).Cells("GoodCode").Value) = "Z9401")
-                        Dialogs.Answering(Of Form)(Sub() Members.Invoke(P, "OnDoubleClick", EventArgs.Empty),
-                            Sub(D)
-                                If TypeOf D Is FrmOrderProdEntry Then
-                                    CType(Members.Field(D, "txtQty1"), TextBox).Text = "3"
-                                    J.Click(D, "btnOk")
-                                ElseIf TypeOf D Is FrmPrizeSelect Then
-                                    Dim T = D.Controls.OfType(Of DataGridView).Single
-                                    Offered = T.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("GoodCode").Value & " " & R.Cells("ProQty").Value)).ToArray
-                                    T.Rows(0).Cells("Selected").Value = True
-                                    J.Btn(D, "تایید").PerformClick()
-                                End If
-                            End Sub)
-                        Dialogs.Answering(Sub() J.Click(E, "btnOk"))
-                        E.Close()
+                        Assert.Equal({"کالایی انتخاب نشده است"}, Dialogs.Answering(Sub() J.Btn(E, "ثبت").PerformClick()))
+                        J.Pick(J.Btn(E, "افزودن کالا"), "Z9401")
+                        J.Pick(J.Btn(E, "افزودن کالا"), "Z9402")
+                        E.Controls.OfType(Of DataGridView).Single.Rows(0).Cells("Amount").Value = 3D
+                        Assert.Empty(Dialogs.Answering(Sub() J.Btn(E, "ثبت").PerformClick()))
                     End Sub)
+                CType(Members.Field(H, "ucCustomer"), UCSelector).ID = "9401"
+                CType(Members.Field(H, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(H, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                J.Click(H, "radMenuItem1")
+                Dim G = CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"9401 9402 3000"}, Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", {"DetailCode1", "DetailCode2", "SumPrice"}.Select(Function(C) G.GetRow(I).Cells(C).Value))).ToArray)
+                G.Row = 0
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(H, "radMenuItem8")))
+                Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text.EndsWith("235047.rpt"))
+                Dim T = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
+                V.Close()
+                Assert.Equal({"Z9401 3 3000", "Z9402 1 0"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Format("{0} {1} {2}", R("GoodCode"), R("Amount"), R("Price"))).OrderBy(Function(X) X).ToArray)
             End Sub)
-        Assert.Equal({"Z9402 1"}, Offered)
-        Assert.Equal({"Z9402 1"}, J.Rows("Select s.GoodCode, s.ProQty From S_SalesPromotion s Join GRDBHeader h On h.idGRDB = s.OrderID Where h.DetailCode1 = 9401"))
     End Sub
 End Class

@@ -52,7 +52,7 @@ namespace ZenriRia.DistributionSystem.Sales
         protected override void OnLoad(EventArgs e)
         {
             base.OnLoad(e);
-            cmbType.DataSource = Utility.DataAdapter("SELECT TG.TGCode,TGname FROM dbo.TypeGroupsAccess TGA INNER JOIN dbo.TypeGroups TG ON TGA.Id = TG.Id  WHERE  TypeNo = 1805");
+            cmbType.DataSource = Utility.DataAdapter("SELECT TG.TGCode,TGname FROM dbo.TypeGroupsAccess TGA INNER JOIN dbo.TypeGroups TG ON TGA.TGCode = TG.TGCode  WHERE  TypeNo = 1805 AND TypeMode = 1");
             cmbType.ValueMember = "TGCode";
             cmbType.DisplayMember = "TGname";
             grid.Columns["GoodCode"].ReadOnly = grid.Columns["GoodName"].ReadOnly = true;
