@@ -11,7 +11,7 @@ Public Class ZenriRiaJobs2Tests
     Private Shared Sub Parties()
         NoPromotion()
         Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From GoodPriceType Where PId = 9411 Delete From GoodPriceTypeH Where PId = 9411 Delete From GoodGroup Where GID = 9411" &
+                   SQLLib.ExecuteX("Delete From GoodGroup Where GID = 9411" &
                                    " Delete From CompanyPersonIdent Where CompanyCode = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
                End Sub)
         J.Parties()
@@ -27,7 +27,7 @@ Public Class ZenriRiaJobs2Tests
                End Sub)
     End Sub
 
-    ' No promotion of supplier 9411 nor prize of an order of 9401 left (so no later order is offered its prize), nor the unpriced receipt 9411 (which later costing would meet).
+    ' No promotion of supplier 9411 nor prize of an order of 9401 left (so no later order is offered its prize), nor its receipt 9411 and price list 9411 (which later costing would meet).
     Private Shared Sub NoPromotion()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
@@ -36,7 +36,8 @@ Public Class ZenriRiaJobs2Tests
                                    " Delete From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
                                    " Delete From S_PromotionConditionBasket Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
                                    " Delete From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Delete From S_PromotionHeader Where SupplierID = 9411" &
-                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDNo = 9411 And RDType = 1) Delete From GoodRecDlvH Where RDNo = 9411 And RDType = 1")
+                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDNo = 9411 And RDType = 1) Delete From GoodRecDlvH Where RDNo = 9411 And RDType = 1" &
+                                   " Delete From GoodPriceType Where PId = 9411 Delete From GoodPriceTypeH Where PId = 9411")
                End Sub)
     End Sub
 
