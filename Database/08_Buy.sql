@@ -35,7 +35,7 @@ CREATE TABLE GoodCompInfo (
 GO
 -- Class of a goods category (GoodCategory is made by a later script).
 CREATE FUNCTION dbo.G_fnCatClass (@CatCode int)
-RETURNS smallint
+RETURNS int
 AS
 BEGIN
     RETURN (SELECT CatclassCode FROM GoodCategory WHERE CatCode = @CatCode)

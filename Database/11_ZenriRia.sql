@@ -65,7 +65,7 @@ INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (
 INSERT INTO S_PromotionPermisionPGroup (PGroupID, PGroupName, PClassID) VALUES (6, N'گروه مشتریان', 2)
 GO
 CREATE TABLE S_PromotionHeader (
-    PromotionID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PromotionID int NOT NULL PRIMARY KEY,
     PromotionName nvarchar(200) NULL,
     SupplierID int NULL,
     StartDate nvarchar(10) NULL,
@@ -142,9 +142,11 @@ CREATE TABLE S_SaleLimitationGoodCode (
 )
 GO
 CREATE TABLE S_SalesLimitationDetails (
+    LimitDetailID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     LimitID int NOT NULL,
     PCode nvarchar(20) NOT NULL,
-    PGroupID int NOT NULL
+    PGroupID int NOT NULL,
+    PName nvarchar(200) NULL
 )
 GO
 CREATE TABLE GoodCreditH (
@@ -346,13 +348,17 @@ CREATE TABLE S_PromotionConditions (
     Amount float NULL,
     CalculateID int NULL,
     RatioID int NULL,
-    ConStatus int NULL
+    ConStatus int NULL,
+    ConSelective int NULL,
+    ConStatusLog nvarchar(100) NULL
 )
 GO
 CREATE TABLE S_PromotionConditionBasket (
+    RegID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     ConditionID int NOT NULL,
     GoodCode nvarchar(30) NOT NULL,
-    PRIMARY KEY (ConditionID, GoodCode)
+    Amount float NULL,
+    UNIQUE (ConditionID, GoodCode)
 )
 GO
 -- Prizes and discounts given to an order (OrderID), kept on its approval (OrderOkID) and its invoice (FactType/FinancYear/FactNo).
@@ -830,4 +836,150 @@ BEGIN
         DELETE FROM Fact WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo
         SET @OK = 1
     END
+END
+GO
+-- Who a promotion is for: centres (PGroupID 1, PCode an InvCode) or detail accounts of the other groups (visitors, customers...).
+CREATE TABLE S_PromotionPermision (
+    RegID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    PromotionID int NOT NULL,
+    PGroupID int NOT NULL,
+    PCode int NOT NULL
+)
+GO
+-- 011 promotions (FrmPromotionEntry, FrmPromotionConditionEntry, FrmPromotionPrizeEntry / ...SelectiveEntry): the goods picked in the
+-- lookup (ID, Value) and the prize rows a prize form sends.
+CREATE TYPE dbo.ProductTableValue AS TABLE (ID nvarchar(30) NULL, Value nvarchar(200) NULL)
+GO
+CREATE TYPE dbo.PromotionPrize AS TABLE (GoodCode nvarchar(30) NULL, PrizeAmount float NULL, PrizeAmountSupplier float NULL, PrizeQty float NULL, PrizeQtySupplier float NULL,
+    PrizePercent float NULL, PrizePercentSupplier float NULL, PrizePayment int NULL, PrizePaymentDaySupplier int NULL, PrizePaymentType int NULL, PrizeQtyType int NULL)
+GO
+-- A promotion's new condition (its first level, @LevelID): its kind (1 quantity, 2 value), reckoning (1 per line, 2 whole invoice) and amount; @ConditionID returned.
+CREATE PROCEDURE S_Ins_PromotionCondition
+    @PromotionID int, @ConditionType int, @CalculateID int, @OK int OUTPUT, @Amount bigint, @LevelID int, @ConditionID int OUTPUT,
+    @ErrorMessage nvarchar(300) OUTPUT, @RatioID int, @ConSelective int
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF NOT EXISTS (SELECT 1 FROM S_PromotionHeader WHERE PromotionID = @PromotionID AND ISNULL(PromotionStatus, 0) = 0)
+    BEGIN
+        SET @ErrorMessage = N'بخشنامه ثبت نشده یا تایید شده است'
+        RETURN
+    END
+    INSERT INTO S_PromotionConditions (PromotionID, LevelID, ConditionType, Amount, CalculateID, RatioID, ConStatus, ConSelective)
+    VALUES (@PromotionID, @LevelID, @ConditionType, @Amount, @CalculateID, @RatioID, 0, @ConSelective)
+    SET @ConditionID = SCOPE_IDENTITY()
+    SET @OK = 1
+END
+GO
+-- The goods picked (@dtProd) put in condition @ConditionID's basket; goods already in it are left.
+CREATE PROCEDURE S_Ins_PromotionConditionBasket @dtProd dbo.ProductTableValue READONLY, @ConditionID int, @OK int OUTPUT
+AS
+BEGIN
+    SET @OK = 0
+    IF NOT EXISTS (SELECT 1 FROM S_PromotionConditions WHERE ConditionID = @ConditionID) RETURN
+    INSERT INTO S_PromotionConditionBasket (ConditionID, GoodCode, Amount)
+    SELECT DISTINCT @ConditionID, LTRIM(RTRIM(t.ID)), 0 FROM @dtProd t
+    WHERE NOT EXISTS (SELECT 1 FROM S_PromotionConditionBasket b WHERE b.ConditionID = @ConditionID AND b.GoodCode = LTRIM(RTRIM(t.ID)))
+    SET @OK = 1
+END
+GO
+-- A prize (@PrizeType 1 taken always, 2/3 chosen, 4 of a selective level) of condition @ConditionID's level @LevelID with its rows (@dtPrize).
+CREATE PROCEDURE S_Ins_PromotionPrize
+    @dtPrize dbo.PromotionPrize READONLY, @ConditionID int, @PrizeType int, @OK int OUTPUT, @LevelID int, @PromotionID int
+AS
+BEGIN
+    DECLARE @PrizeID int
+    SET @OK = 0
+    IF NOT EXISTS (SELECT 1 FROM S_PromotionConditions WHERE ConditionID = @ConditionID AND PromotionID = @PromotionID) OR NOT EXISTS (SELECT 1 FROM @dtPrize) RETURN
+    INSERT INTO S_PromotionPrizeHeader (ConditionID, LevelID, PrizeType) VALUES (@ConditionID, @LevelID, @PrizeType)
+    SET @PrizeID = SCOPE_IDENTITY()
+    INSERT INTO S_PromotionPrizeDetails (PrizeID, GoodCode, PrizeQty, PrizeQtyType, PrizeQtySupplier, PrizeAmount, PrizeAmountSupplier, PrizePercent, PrizePercentSupplier,
+        PrizePaymentDay, PrizePaymentDaySupplier, PrizePaymenttype, PrizeDefault)
+    SELECT @PrizeID, NULLIF(LTRIM(RTRIM(GoodCode)), '-1'), PrizeQty, PrizeQtyType, PrizeQtySupplier, PrizeAmount, PrizeAmountSupplier, PrizePercent, PrizePercentSupplier,
+        PrizePayment, PrizePaymentDaySupplier, PrizePaymentType, 0
+    FROM @dtPrize
+    SET @OK = 1
+END
+GO
+-- The financial year (A_FinancYearInf) that date number @Date falls in.
+CREATE FUNCTION dbo.getFinancYear (@Date int)
+RETURNS nvarchar(4)
+AS
+BEGIN
+    RETURN (SELECT TOP 1 FinancYear FROM A_FinancYearInf WHERE @Date BETWEEN StartDate AND EndDate ORDER BY FinancYear DESC)
+END
+GO
+-- 011 quotas (FrmLimitationGoodSaleEntry): who the quota is for (a centre, visitor, customer or customer group code of group PGroupID) and the goods.
+CREATE TYPE dbo.PCodeLimitationTable AS TABLE (PCode nvarchar(20) NULL, PGroupID int NULL, PName nvarchar(200) NULL)
+GO
+-- A new quota, active: at most @LimitAmount of each good of @dtGoodCode per invoice line, day, month or the whole period (@LimitType 1-4)
+-- for each of @dtPCode from @StartDate to @EndDate; refused without goods or without anyone it is for.
+CREATE PROCEDURE S_Ins_SaleLimitation
+    @dtPCode dbo.PCodeLimitationTable READONLY, @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @UserCode int, @dtGoodCode dbo.ProductID READONLY,
+    @StartDate nvarchar(10), @EndDate nvarchar(10), @LimitAmount int, @LimitType int
+AS
+BEGIN
+    DECLARE @LimitID int
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    IF NOT EXISTS (SELECT 1 FROM @dtGoodCode) SET @ErrorMessage = N'کالا انتخاب نشده است'
+    ELSE IF NOT EXISTS (SELECT 1 FROM @dtPCode) SET @ErrorMessage = N'مشمولین سهمیه انتخاب نشده اند'
+    IF @ErrorMessage <> '' RETURN
+    INSERT INTO S_SalesLimitation (StartDate, EndDate, LimitAmount, LimitType, LimitStatus, UserCode) VALUES (@StartDate, @EndDate, @LimitAmount, @LimitType, 1, @UserCode)
+    SET @LimitID = SCOPE_IDENTITY()
+    INSERT INTO S_SaleLimitationGoodCode (LimitID, GoodCode) SELECT DISTINCT @LimitID, LTRIM(RTRIM(GoodCode)) FROM @dtGoodCode
+    INSERT INTO S_SalesLimitationDetails (LimitID, PCode, PGroupID, PName) SELECT DISTINCT @LimitID, LTRIM(RTRIM(PCode)), PGroupID, PName FROM @dtPCode
+    SET @OK = 1
+END
+GO
+-- 011 customer requests printed as a pro-forma without stock control (FrmOrderTempHeader / FrmOrderTempEntry): requests (TypeNo 1805) and their lines, kept apart from orders.
+CREATE TABLE GRDBHeaderTemp (
+    idGRDB int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    RDBaseNo int NOT NULL,
+    BaseDate int NULL,
+    StrDate nvarchar(10) NULL,
+    DetailCode1 int NULL,
+    DetailCode2 int NULL,
+    InvCode smallint NULL,
+    UserCode int NULL,
+    TGCode smallint NULL,
+    [time] nvarchar(8) NULL,
+    UNIQUE (TypeNo, FinancYear, RDBaseNo)
+)
+GO
+CREATE TABLE GoodRDBaseTemp (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    TypeNo smallint NOT NULL,
+    FinancYear nvarchar(4) NOT NULL,
+    RDBaseNo int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    Amount float NULL,
+    Fee float NULL,
+    CompFlag bit NOT NULL DEFAULT 0
+)
+GO
+-- The pro-forma's rows (235047.rpt): the request's header, centre, customer and visitor with each line's good, quantity, fee and price.
+CREATE VIEW G_vwGRDB_BaseReptemp
+AS
+SELECT h.TypeNo, h.FinancYear, h.RDBaseNo, h.StrDate, h.BaseDate, h.InvCode, i.InvName, h.DetailCode1, c.DetailAccDesc AS CustomerName, h.DetailCode2, v.DetailAccDesc AS VisitorName,
+       h.TGCode, b.GoodCode, g.GoodName, g.CountUnit, b.Amount, b.Fee, b.Amount * b.Fee AS Price
+FROM GRDBHeaderTemp h JOIN GoodRDBaseTemp b ON b.TypeNo = h.TypeNo AND b.FinancYear = h.FinancYear AND b.RDBaseNo = h.RDBaseNo
+LEFT JOIN Inventory i ON i.InvCode = h.InvCode LEFT JOIN A_DetailAccIdent c ON c.DetailAccCode = h.DetailCode1
+LEFT JOIN A_DetailAccIdent v ON v.DetailAccCode = h.DetailCode2 LEFT JOIN Good g ON g.GoodCode = b.GoodCode
+GO
+-- Deletes request @RDBaseNo of the year of @OrderDate with its lines.
+CREATE PROCEDURE S_Del_OrderTemp @OK int OUTPUT, @ErrorMessage nvarchar(300) OUTPUT, @RDBaseNo int, @OrderDate nvarchar(10)
+AS
+BEGIN
+    SET @OK = 0
+    SET @ErrorMessage = ''
+    DELETE FROM GoodRDBaseTemp WHERE TypeNo = 1805 AND FinancYear = LEFT(@OrderDate, 4) AND RDBaseNo = @RDBaseNo
+    DELETE FROM GRDBHeaderTemp WHERE TypeNo = 1805 AND FinancYear = LEFT(@OrderDate, 4) AND RDBaseNo = @RDBaseNo
+    IF @@ROWCOUNT = 0
+        SET @ErrorMessage = N'درخواست یافت نشد'
+    ELSE
+        SET @OK = 1
 END
