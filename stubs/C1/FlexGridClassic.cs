@@ -121,7 +121,8 @@ namespace C1.Win.C1FlexGrid.Classic
 
         public string get_TextMatrix(int r, int c) => GetDataDisplay(r, c);
         // TextMatrix is text: an enum (a CheckState) given by VB arrives as its number, as VB's conversion to String gives it.
-        public void set_TextMatrix(int r, int c, object v) { if (v is Enum) v = Convert.ToInt64(v).ToString(); if (!SetData(r, c, v, true)) SetData(r, c, v, false); }
+        // A write from another thread (a BackgroundWorker's DoWork) goes through the grid's own thread, which paints the same cells.
+        public void set_TextMatrix(int r, int c, object v) { if (InvokeRequired && IsHandleCreated) { Invoke((Action)(() => set_TextMatrix(r, c, v))); return; } if (v is Enum) v = Convert.ToInt64(v).ToString(); if (!SetData(r, c, v, true)) SetData(r, c, v, false); }
         public double get_ValueMatrix(int r, int c)
         {
             var v = GetData(r, c);
@@ -197,7 +198,7 @@ namespace C1.Win.C1FlexGrid.Classic
         }
         public void set_Cell(CellPropertySettings s, int r1, int c1, object v) => set_Cell(s, r1, c1, r1, c1, v);
         public void set_Cell(CellPropertySettings s, int r1, int c1, int r2, int c2, object v)
-        {
+        { if (InvokeRequired && IsHandleCreated) { Invoke((Action)(() => set_Cell(s, r1, c1, r2, c2, v))); return; }
             if (r1 < 0) r1 = Row; if (c1 < 0) c1 = Col; if (r2 < 0) r2 = r1; if (c2 < 0) c2 = c1;
             for (int r = Math.Min(r1, r2); r <= Math.Max(r1, r2); r++)
                 for (int c = Math.Min(c1, c2); c <= Math.Max(c1, c2); c++)
