@@ -69,9 +69,9 @@ namespace C1.Win.C1FlexGrid
             set
             {
                 if (view != null) view.ListChanged -= View_ListChanged;
-                if (dataSource is BindingSource ob) ob.ListChanged -= Source_ListChanged;
+                if (dataSource is BindingSource ob) { ob.ListChanged -= Source_ListChanged; ob.PositionChanged -= Source_PositionChanged; }
                 dataSource = value; view = null;
-                if (value is BindingSource bs) bs.ListChanged += Source_ListChanged;
+                if (value is BindingSource bs) { bs.ListChanged += Source_ListChanged; bs.PositionChanged += Source_PositionChanged; }
                 Hook();
                 Rebind(true);
             }
@@ -87,6 +87,12 @@ namespace C1.Win.C1FlexGrid
         {
             var old = view; Hook();
             if (old != view) { if (!binding) Rebind(true); } else View_ListChanged(sender, e);
+        }
+        // A grid bound to a BindingSource shows its current row where a navigator on the same source moves it.
+        void Source_PositionChanged(object sender, EventArgs e)
+        {
+            int p = ((BindingSource)sender).Position;
+            if (p >= 0 && rows.Fixed + p < rows.Count && Row != rows.Fixed + p) Row = rows.Fixed + p;
         }
         public string DataMember { get => dataMember; set { dataMember = value; if (dataSource is DataSet) DataSource = dataSource; } }
         public bool AutoGenerateColumns { get; set; } = true;
