@@ -85,4 +85,103 @@ Public Class ConfigJobsTests
         Assert.Equal("9 1500 45 3 سند شركت", Kept())
         AssetJobsTests.Screen("پيكربندي", "اطلاعات ثابت سیستمی", Sub(F) Assert.Equal("45", AssetJobsTests.Box(Of Control)(F, "txtShareDays").Text))
     End Sub
+    ' The payroll constants typed on their screen are saved; an empty box saves nothing.
+    <Fact>
+    Public Sub PayrollConstantsAreSavedAndAnEmptyBoxIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Dim Kept = Function() BuyConfigJobsTests.Rows("Select CYear, CoeOver, CoeNight, motto From P_Constant")
+        Dim Before = Kept()
+        AssetJobsTests.Screen("پيكربندي", "اطلاعات ثابت", Sub(F)
+            AssetJobsTests.Box(Of Control)(F, "CoeOver").Text = "1.4"
+            AssetJobsTests.Box(Of Control)(F, "CoeNight").Text = ""
+            Assert.Equal({"ثبت نشد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdUpdate")))
+            Assert.Equal(Before, Kept())
+            AssetJobsTests.Box(Of Control)(F, "CYear").Text = "1405"
+            AssetJobsTests.Box(Of Control)(F, "CoeNight").Text = "0.35"
+            AssetJobsTests.Box(Of Control)(F, "motto").Text = "كار و تلاش"
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdUpdate")))
+        End Sub)
+        Assert.Equal("1405 1.4 0.35 كار و تلاش", Kept())
+    End Sub
+
+    ' The parameters of the salary-order items: the columns are headed by the items' names (unnamed items hidden); a value that is not a number
+    ' saves nothing, numbers are saved. (No screen adds P_SalSetup's rows: the test writes one.)
+    <Fact>
+    Public Sub SalaryItemParametersAreSavedAndANonNumberIsRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From P_SalSetup Insert Into P_SalSetup (Keycode, KeyDesc) Values (1, N'مشمول بيمه')")
+               End Sub)
+        Dim Kept = Function() BuyConfigJobsTests.Rows("Select Keycode, sal1, sal2, sal3 From P_SalSetup")
+        AssetJobsTests.Screen("پيكربندي", "تنظيم پارامترهاي اقلام حكم حقوقي", Sub(F)
+            Dim G = Grid(F, "fgList")
+            Assert.Equal("حقوق پايه", G.get_TextMatrix(0, 3))
+            Assert.True(G.get_ColHidden(11))
+            Assert.Equal("1 مشمول بيمه", G.get_TextMatrix(1, 1) & " " & G.get_TextMatrix(1, 2))
+            BuyConfigJobsTests.Typed(G, 1, 3, "1")
+            BuyConfigJobsTests.Typed(G, 1, 4, "x")
+            Assert.Equal({"ثبت انجام نشد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+            Assert.Equal("1 0 0 0", Kept())
+            BuyConfigJobsTests.Typed(G, 1, 4, "0.5")
+            Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+        End Sub)
+        Assert.Equal("1 1 0.5 0", Kept())
+    End Sub
+
+    ' The salary voucher's debit accounts of a cost group and its credit accounts: a code that is no account is cleared, a known one brings its
+    ' name; the credit accounts are not saved while one is missing.
+    <Fact>
+    Public Sub SalaryVoucherAccountsAreSavedAndAMissingOneIsRefused()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101)" &
+                                   " Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101)")
+               End Sub)
+        AssetJobsTests.Screen("پيكربندي", "حساب هاي بدهكار سند حقوق", Sub(F)
+            Dim G = Grid(F, "fgList")
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 5) = "OverPay")
+            Assert.Equal("اضافه كار", G.get_TextMatrix(R, 1))
+            BuyConfigJobsTests.Typed(G, R, 2, "99999")
+            Assert.Equal("", G.get_TextMatrix(R, 2))
+            BuyConfigJobsTests.Typed(G, R, 2, "81101")
+            Assert.Equal("هزينه حقوق", G.get_TextMatrix(R, 3))
+            Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+        End Sub)
+        Assert.Equal("81101 هزينه حقوق", BuyConfigJobsTests.Rows("Select Ast, DescR From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
+        AssetJobsTests.Screen("پيكربندي", "سند حقوق- حساب بستانكار", Sub(F)
+            Dim G = Grid(F, "fgList")
+            For R = 2 To G.Rows - 1
+                BuyConfigJobsTests.Typed(G, R, 2, "31101")
+            Next
+            Assert.Equal({"حساب معين وارد شود"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+            BuyConfigJobsTests.Typed(G, 1, 2, "31101")
+            Assert.Equal("حقوق پرداختني", G.get_TextMatrix(1, 3))
+            Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+        End Sub)
+        Assert.Equal("31101", BuyConfigJobsTests.Rows("Select Distinct Ast From p_DSalaryAcc2"))
+    End Sub
+
+    ' Two cost groups added below the list (the Down key on its last row) and the first one renamed are saved.
+    <Fact>
+    Public Sub CostGroupsAreAddedAndRenamed()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From P_CostAstGroup Where AstGroupCode > 1")
+               End Sub)
+        Dim Kept = Function() BuyConfigJobsTests.Rows("Select AstGroupCode, AstGroupDesc From P_CostAstGroup Order By AstGroupCode")
+        AssetJobsTests.Screen("پيكربندي", "گروه عامل هزينه", Sub(F)
+            Dim G = Grid(F, "grdDataGrid")
+            Assert.Equal("1", G.get_TextMatrix(1, 0))
+            For Each K In {"2 اداري", "3 توليد"}
+                G.Select(G.Rows - 1, 0)
+                Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Down))
+                BuyConfigJobsTests.Typed(G, G.Rows - 1, 0, K.Split(" "c)(0))
+                BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, K.Split(" "c)(1))
+            Next
+            BuyConfigJobsTests.Typed(G, 1, 1, "عمومي ستاد")
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
+        Assert.Equal("1 عمومي ستاد | 2 اداري | 3 توليد", Kept())
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From P_CostAstGroup Where AstGroupCode > 1 Update P_CostAstGroup Set AstGroupDesc = N'عمومي' Where AstGroupCode = 1"))
+    End Sub
 End Class
