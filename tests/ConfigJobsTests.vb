@@ -184,4 +184,42 @@ Public Class ConfigJobsTests
         Assert.Equal("1 عمومي ستاد | 2 اداري | 3 توليد", Kept())
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From P_CostAstGroup Where AstGroupCode > 1 Update P_CostAstGroup Set AstGroupDesc = N'عمومي' Where AstGroupCode = 1"))
     End Sub
+    ' A good's code changed on Config's code-change screen is changed in its stock rows too; a new code already in use is refused.
+    ' A detail account's code changed on the detail code-change screen is changed in its voucher lines too.
+    <Fact>
+    Public Sub GoodAndDetailCodesAreChangedWhereverTheyAreKept()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From GoodStock Where GoodCode In (N'9141', N'9142') Delete From Good Where GoodCode In (N'9141', N'9142')" &
+                                   " Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'9141', N'پيچ 6', 1, N'عدد')" &
+                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchYear, Stock) Values (N'1405', 1, N'9141', N'1405', 7)" &
+                                   " Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9941 Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9941" &
+                                   " Delete From A_DetailAccIdent Where DetailAccCode In (7711, 7712)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (7711, N'شعبه غرب', 1)" &
+                                   " Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, N'انتقال', 20140, N'1405/02/20', 20, 1)" &
+                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 11101, 7711, N'انتقال', 100, 0)")
+               End Sub)
+        AssetJobsTests.Screen("پيكربندي", "تغيير كد كالا", Sub(F)
+            Dim Old = AssetJobsTests.Box(Of Control)(F, "txtOldGoodCode"), Nw = AssetJobsTests.Box(Of Control)(F, "txtNewGoodCode")
+            Old.Text = "9141"
+            Members.Invoke(Old, "OnLeave", EventArgs.Empty)
+            Assert.Equal("پيچ 6", AssetJobsTests.Box(Of Control)(F, "TxtOldGoodName").Text)
+            Nw.Text = "1001"
+            Assert.Contains("كد جديد قبلا تعريف شده است", String.Join(" ", AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdOk"))))
+            Nw.Text = "9142"
+            Assert.Equal({"اتمام جايگزيني"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdOk")))
+        End Sub)
+        Assert.Equal("9142 پيچ 6 7", BuyConfigJobsTests.Rows("Select g.GoodCode, GoodName, Stock From Good g Join GoodStock s On s.GoodCode = g.GoodCode Where g.GoodCode In (N'9141', N'9142')"))
+        AssetJobsTests.Screen("پيكربندي", "تغيير كد تفصیل", Sub(F)
+            Dim Old = AssetJobsTests.Box(Of Control)(F, "txtOldGoodCode")
+            Old.Text = "7711"
+            Members.Invoke(Old, "OnLeave", EventArgs.Empty)
+            AssetJobsTests.Box(Of Control)(F, "txtNewGoodCode").Text = "7712"
+            Assert.Equal({"اتمام جايگزيني"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdOk")))
+        End Sub)
+        Assert.Equal("7712 شعبه غرب", BuyConfigJobsTests.Rows("Select DetailAccCode, DetailAccDesc From A_DetailAccIdent Where DetailAccCode In (7711, 7712)"))
+        Assert.Equal("7712", BuyConfigJobsTests.Rows("Select DetailAccCode From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9941"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodStock Where GoodCode = N'9142' Delete From Good Where GoodCode = N'9142' Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9941" &
+                                     " Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9941 Delete From A_DetailAccIdent Where DetailAccCode = 7712"))
+    End Sub
 End Class
