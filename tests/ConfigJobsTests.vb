@@ -222,4 +222,44 @@ Public Class ConfigJobsTests
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodStock Where GoodCode = N'9142' Delete From Good Where GoodCode = N'9142' Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9941" &
                                      " Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9941 Delete From A_DetailAccIdent Where DetailAccCode = 7712"))
     End Sub
+    ' Three type groups added (each new row takes the next code; one without a name refused until named) and the third deleted; the receipt type 101 then given to the
+    ' second group on the access screen, and taken back.
+    <Fact>
+    Public Sub TypeGroupsAreDefinedAndGivenReceiptTypes()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From TypeGroupsAccess Delete From TypeGroups")
+               End Sub)
+        AssetJobsTests.Screen("پيكربندي", "تعريف گروه", Sub(F)
+            Dim G = Grid(F, "flxAssetPlace")
+            For Each K In {"نقدي", "اعتباري"}
+                AssetJobsTests.Click(F, "_cmdAction_3")
+                BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, K)
+            Next
+            AssetJobsTests.Click(F, "_cmdAction_3")
+            Assert.Equal({"نام رديف:3 وارد نشده است"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "_cmdAction_1")))
+            Assert.Equal("", BuyConfigJobsTests.Rows("Select TGCode From TypeGroups"))
+            BuyConfigJobsTests.Typed(G, 3, 1, "چك")
+            Assert.Equal({"تغييرات ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "_cmdAction_1")))
+            Assert.Equal("1 2 3", Column(G, 0))
+            G.Row = 3
+            Assert.Equal({"آيا حذف گروه مذكور حذف شود؟"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "_cmdAction_2")))
+        End Sub)
+        Assert.Equal("1 نقدي | 2 اعتباري", BuyConfigJobsTests.Rows("Select TGCode, TGName From TypeGroups Order By TGCode"))
+        AssetJobsTests.Screen("پيكربندي", "دسترسي به گروهها", Sub(F)
+            Dim G = Grid(F, "flxTypeAccessGroup")
+            AssetJobsTests.Box(Of ComboBox)(F, "cmbMode").SelectedIndex = 1
+            AssetJobsTests.Box(Of Control)(F, "txtType").Text = "101"
+            AssetJobsTests.Click(F, "CmdRet")
+            Assert.Equal("101 101", Column(G, 1))
+            Assert.Equal("نقدي اعتباري", Column(G, 4))
+            BuyConfigJobsTests.Typed(G, 2, 5, "True")
+            AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave"))
+            Assert.Equal("2 101 2", BuyConfigJobsTests.Rows("Select TypeMode, TypeNo, TGCode From TypeGroupsAccess"))
+            Assert.Equal("False True", Column(G, 5))
+            BuyConfigJobsTests.Typed(G, 2, 5, "False")
+            AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave"))
+        End Sub)
+        Assert.Equal("", BuyConfigJobsTests.Rows("Select TGCode From TypeGroupsAccess"))
+    End Sub
 End Class
