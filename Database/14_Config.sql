@@ -176,3 +176,30 @@ UPDATE Z_Config SET TaxAst = ISNULL(TaxAst, 0), MaxSaleAward = ISNULL(MaxSaleAwa
     LastStatusFilterRec = ISNULL(LastStatusFilterRec, ''), StartTime = ISNULL(NULLIF(StartTime, ''), '0'), EndTime = ISNULL(NULLIF(EndTime, ''), '0'), Lictablet = ISNULL(NULLIF(Lictablet, ''), '0'),
     Chklictablet = ISNULL(Chklictablet, 0), MaxReqActDays = ISNULL(MaxReqActDays, 0), MyDocChap = ISNULL(MyDocChap, '')
 GO
+-- Renewal of the receive/pay status-change vouchers (frmRenewRecpaysStatusDocs): for each status change (a status of a header, R_RPStatusHeader) dated
+-- @FDate..@TDate of the devices listed in @Devices ("1, 2"), in the order they were made, its voucher is deleted and made again by
+-- R_spCreateAutoDoc_stChng with what the status change screen gave it: the operation, system and user of the old voucher, the source/use
+-- (RPID) and its name, the detail account of the status (else the cheque's).
+CREATE PROCEDURE R_RenewStatusChangeDocs @FDate int, @TDate int, @Devices nvarchar(1000)
+AS
+BEGIN
+    DECLARE @id int, @Auto int, @Op int, @Sys smallint, @User int, @Ast int, @Det int, @Art nvarchar(200)
+    SELECT S.idStatus INTO #Renew FROM R_RPStatus S
+    WHERE S.idRPS IS NOT NULL AND S.StatusDate BETWEEN @FDate AND @TDate AND S.DevID IN (SELECT Part FROM dbo.fnSplitString(@Devices, ','))
+    WHILE EXISTS (SELECT * FROM #Renew)
+    BEGIN
+        SELECT TOP 1 @id = idStatus FROM #Renew ORDER BY idStatus
+        SELECT @Auto = S.idAutoDoc, @Op = T.DocOpCode, @Sys = 4, @User = H.UserCode, @Ast = ISNULL(S.RPID, 0), @Det = ISNULL(NULLIF(S.DetailCode, 0), R.DetailCode2),
+            @Art = ISNULL(N' ' + P.RPDsc + N' ', N'')
+        FROM R_RPStatus S INNER JOIN RecPay R ON R.idRP = S.idRP LEFT JOIN R_RPStatusHeader H ON H.idRPS = S.idRPS
+            LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode LEFT JOIN RecPayType P ON P.RPID = S.RPID
+        WHERE S.idStatus = @id
+        SELECT @Op = ISNULL(D.DocOpCode, @Op), @Sys = ISNULL(D.SystemCode, @Sys), @User = ISNULL(D.UserCode, @User)
+        FROM A_AccAutoDocId A INNER JOIN A_AccDocuments D ON D.FinancYear = A.FinancYear AND D.TempDocNo = A.TempDocNo WHERE A.idAutoDoc = @Auto
+        IF @Auto IS NOT NULL EXEC A_spDeleteDoc @idAutoDoc = @Auto
+        EXEC R_spCreateAutoDoc_stChng @id, @Op, @Sys, @Ast, @Det, @Art, @User
+        DELETE FROM #Renew WHERE idStatus = @id
+    END
+    DROP TABLE #Renew
+END
+GO

@@ -262,4 +262,44 @@ Public Class ConfigJobsTests
         End Sub)
         Assert.Equal("", BuyConfigJobsTests.Rows("Select TGCode From TypeGroupsAccess"))
     End Sub
+    ' A received cheque (device 1) moved to "collected" on the given day, with its status-change voucher as the status change screen makes it.
+    Private Shared Function Collected(ByVal No As Integer, ByVal Day As String) As Integer
+        SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, lastStatus) Values (N'1405', 1, " & No & ", 1, 20100, N'1405/01/11', 500, " & No & ", 2)" &
+                        " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, " & No & ", 1, 20100, N'1405/01/11' From RecPay Where DevID = 1 And ReceiveNo = " & No &
+                        " Insert Into R_RPStatusHeader (FinancYear, DevID, StatusCode, StatusSerial, UserCode) Values (N'1405', 1, 2, " & No & ", 1)" &
+                        " Insert Into R_RPStatus (idRP, idRPS, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, (Select idRPS From R_RPStatusHeader Where StatusSerial = " & No & "), N'1405', 1, " & No & ", 2, " & DateConvert.DtoN(Day) & ", N'" & Day & "' From RecPay Where DevID = 1 And ReceiveNo = " & No)
+        Dim Id = CInt(TestDb.Scalar("Select Max(idStatus) From R_RPStatus"))
+        SQLLib.ExecuteX("R_spCreateAutoDoc_stChng @idStatus = " & Id & ", @OpCode = 401, @sysCode = 4, @AstAcc = 0, @DetailAcc2 = 0, @PArticl4 = '', @UserCode = 1")
+        Return Id
+    End Function
+
+    ' After the account of the "collected" status changed, the status-change vouchers of the cheques received in the dates given are made again on
+    ' it; a status change outside the dates keeps its voucher, and a start date after the end date is refused.
+    <Fact>
+    Public Sub StatusChangeVouchersAreMadeAgainForTheDatesAndDevicesGiven()
+        Dim Inside = 0, Outside = 0
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Inside = Collected(9951, "1405/03/10")
+                   Outside = Collected(9952, "1405/09/10")
+                   SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11101 Where DevID = 1 And StatusCode = 2")
+               End Sub)
+        Dim Lines = Function(Id As Integer) BuyConfigJobsTests.Rows("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Where S.idStatus = " & Id & " Order By I.DebtPrice Desc")
+        Dim Old = CInt(TestDb.Scalar("Select idAutoDoc From R_RPStatus Where idStatus = " & Inside))
+        Assert.Equal("11102 500 0 | 11201 0 500", Lines(Inside))
+        AssetJobsTests.Screen("پيكربندي", "حذف و ثبت مجدد اسناد تغییر وضعیت دریافت و پرداخت", Sub(F)
+            Dim D1 = AssetJobsTests.Box(Of Control)(F, "BaseDate1"), D2 = AssetJobsTests.Box(Of Control)(F, "BaseDate2")
+            D1.Text = "1405/06/31"
+            D2.Text = "1405/01/01"
+            Assert.Equal({"تاریخ شروع بزرگتر می باشد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+            D1.Text = "1405/01/01"
+            D2.Text = "1405/06/31"
+            AssetJobsTests.Box(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "CmbDeviceMulti").SetEditValue("1")
+            Assert.Equal("اتمام عملیات", AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")).Last)
+        End Sub)
+        Assert.Equal("11101 500 0 | 11201 0 500", Lines(Inside))
+        Assert.Equal("11102 500 0 | 11201 0 500", Lines(Outside))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where idAutoDoc = " & Old)))
+        Ui.Run(Sub() SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11102 Where DevID = 1 And StatusCode = 2"))
+    End Sub
 End Class
