@@ -302,4 +302,45 @@ Public Class ConfigJobsTests
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where idAutoDoc = " & Old)))
         Ui.Run(Sub() SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11102 Where DevID = 1 And StatusCode = 2"))
     End Sub
+    ' The suite settings: a flag ticked is written at once; the two logos picked from .bmp files (the box clicked, the file chosen) are saved
+    ' and shown again when the screen opens (which a fresh database, with no logo, opens without an error).
+    <Fact>
+    Public Sub SuiteSettingsSaveTheFlagsAndTheTwoLogos()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Dim Files = {1, 2}.Select(Function(K) IO.Path.Combine(IO.Path.GetTempPath(), "logo" & K & "_" & Process.GetCurrentProcess.Id & ".bmp")).ToArray
+        For K = 0 To 1
+            Using B As New Bitmap(3 + K, 2)
+                B.SetPixel(0, 0, Color.Red)
+                B.Save(Files(K), Drawing.Imaging.ImageFormat.Bmp)
+            End Using
+        Next
+        Try
+            AssetJobsTests.Screen("پيكربندي", "تنظيمات كلي سيستم جامع", Sub(F)
+                Dim Cb = AssetJobsTests.Box(Of CheckBox)(F, "Check1")
+                Members.Invoke(Cb, "OnClick", EventArgs.Empty)
+                Assert.True(CBool(TestDb.Scalar("Select InvMaxSerialCheck From Z_Config")))
+                Dim Dlg = F.GetType.GetField("CommonDialog1Open").GetValue(F)
+                For K = 0 To 1
+                    Dim File = Files(K)
+                    Assert.Empty(Dialogs.Answering(Of Form)(Sub() Members.Invoke(AssetJobsTests.Box(Of PictureBox)(F, "_Arm_" & (K + 1)), "OnClick", EventArgs.Empty),
+                                                            Sub(D)
+                                                                CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = File
+                                                                CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                            End Sub))
+                Next
+                Members.Invoke(Cb, "OnClick", EventArgs.Empty)
+            End Sub)
+            Assert.False(CBool(TestDb.Scalar("Select InvMaxSerialCheck From Z_Config")))
+            Assert.Equal(IO.File.ReadAllBytes(Files(0)), CType(TestDb.Scalar("Select Arm1 From Z_Config"), Byte()))
+            Assert.Equal(IO.File.ReadAllBytes(Files(1)), CType(TestDb.Scalar("Select Arm2 From Z_Config"), Byte()))
+            AssetJobsTests.Screen("پيكربندي", "تنظيمات كلي سيستم جامع", Sub(F)
+                Assert.Equal("3 4", String.Join(" ", {1, 2}.Select(Function(K) AssetJobsTests.Box(Of PictureBox)(F, "_Arm_" & K).Image.Width)))
+            End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Update Z_Config Set Arm1 = NULL, Arm2 = NULL"))
+            For Each File In Files
+                IO.File.Delete(File)
+            Next
+        End Try
+    End Sub
 End Class

@@ -75,11 +75,9 @@ Partial Friend Class frmConfigSetup
 
 
     ''' <summary>
-    ''' Rebuilds the first logo from the Arm1 column of the first Z_Config row by writing it to a
-    ''' temporary file and loading that file.
+    ''' Shows the first logo from the Arm1 column of the first Z_Config row.
     ''' </summary>
     Private Sub ShowPicture1()
-        Dim ShowDefaultImage As Byte
         On Error Resume Next
         On Error GoTo Err_Show
 
@@ -90,48 +88,14 @@ Partial Friend Class frmConfigSetup
         End If
 
 
-        If IsDBNull(dt.Rows(0).Item("Arm1")) And ShowDefaultImage = 1 Then
+        ' No logo saved yet: the box keeps its own picture.
+        If IsDBNull(dt.Rows(0).Item("Arm1")) Then
             Exit Sub
         End If
 
-        Dim FileNumber As Short
-        Dim nFileLength As Integer
-        Dim BinaryArray() As Byte
-        Dim i As Short
-        Dim BufferSize As Short
-        Dim culZero As Short
-
-
-        ' TempImage.tmp is a relative path shared with ShowPicture2, so the two must run one after
-        ' the other.
-        FileNumber = FreeFile()
-        FileOpen(FileNumber, "TempImage.tmp", OpenMode.Binary, OpenAccess.Write)
-
-        nFileLength = dt.Rows(0).Item("Arm1").ActualSize
-
-        ' The column is copied in 16384-byte blocks with the remainder first. A 40000-byte picture
-        ' gives 7232 bytes, then two full blocks.
-        BufferSize = (nFileLength \ 16384)
-
-        culZero = nFileLength Mod 16384
-
-        ReDim BinaryArray(culZero)
-
-        BinaryArray = dt.Rows(0).Item("Arm1").GetChunk(culZero)
-
-        FilePut(FileNumber, BinaryArray)
-
-        For i = 1 To BufferSize
-            Dim ChankArray(16384) As Object
-            BinaryArray = dt.Rows(0).Item("Arm1").GetChunk(CShort(16384))
-            FilePut(FileNumber, BinaryArray)
-        Next
-
-        ' The file must be closed before Image.FromFile opens it.
-        FileClose(FileNumber) 'close the  file
-
-        Arm.Item(1).Image = System.Drawing.Image.FromFile("TempImage.tmp")
-        Kill("TempImage.tmp")
+        ' The image column comes whole as a Byte array (a DataRow's value has no ADO ActualSize/GetChunk); it is shown from memory, as
+        ' Image.FromFile kept TempImage.tmp open beside the program (the next write to it was a sharing violation).
+        Arm.Item(1).Image = System.Drawing.Image.FromStream(New IO.MemoryStream(CType(dt.Rows(0).Item("Arm1"), Byte())))
 
         ' Keeps normal flow from falling into the error handler.
         Exit Sub
@@ -159,10 +123,7 @@ Err_Show:
 
         Dim nFileNumber As Short
         Dim nFileLength As Integer
-        Dim BufferSize As Short
         Dim BinaryArray() As Byte
-        Dim i As Short
-        Dim culZero As Short
 
         nFileNumber = FreeFile()
 
@@ -177,30 +138,14 @@ Err_Show:
             Exit Sub
         End If
 
-        ' Same split as ShowPicture1, remainder first, so blocks are read back in the order they
-        ' were written.
-        BufferSize = (nFileLength \ 16384)
-
-        culZero = nFileLength Mod 16384
-
-        dt.Rows(0).Item("Arm1").AppendChunk(DBNull.Value)
-
-        ReDim BinaryArray(culZero)
-
+        ReDim BinaryArray(nFileLength - 1)
         FileGet(nFileNumber, BinaryArray)
-
-        dt.Rows(0).Item("Arm1").AppendChunk(BinaryArray)
-
-        ReDim BinaryArray(16384)
-
-        For i = 1 To BufferSize
-            FileGet(nFileNumber, BinaryArray)
-            dt.Rows(0).Item("Arm1").AppendChunk(BinaryArray)
-        Next
-
         FileClose(nFileNumber)
+        ' The picture goes back to Z_Config as a parameter (a DataRow's value has no ADO AppendChunk, and the table read is not written back).
+        Dim Cmd As New SqlClient.SqlCommand("UPDATE Z_Config SET Arm1 = @Arm", JMPUB.Pub1.MyCn)
+        Cmd.Parameters.Add(New SqlClient.SqlParameter("@Arm", SqlDbType.Image, Integer.MaxValue)).Value = BinaryArray
+        Cmd.ExecuteNonQuery()
 
-        dt.Dispose()
 
         Exit Sub
 Err_ins:
@@ -212,7 +157,6 @@ Err_ins:
     ''' Same steps as ShowPicture1, but reads the Arm2 column into the second box.
     ''' </summary>
     Private Sub ShowPicture2()
-        Dim ShowDefaultImage As Byte
         On Error GoTo Err_Show
 
 
@@ -223,44 +167,15 @@ Err_ins:
         End If
 
 
-        If IsDBNull(dt.Rows(0).Item("Arm2")) And ShowDefaultImage = 1 Then
+        ' No logo saved yet: the box keeps its own picture.
+        If IsDBNull(dt.Rows(0).Item("Arm2")) Then
             Exit Sub
         End If
 
 
-        Dim FileNumber As Short
-        Dim nFileLength As Integer
-        Dim BinaryArray() As Byte
-        Dim i As Short
-        Dim BufferSize As Short
-        Dim culZero As Short
-
-
-        FileNumber = FreeFile()
-        FileOpen(FileNumber, "TempImage.tmp", OpenMode.Binary, OpenAccess.Write)
-
-        nFileLength = dt.Rows(0).Item("Arm2").ActualSize
-
-        BufferSize = (nFileLength \ 16384)
-
-        culZero = nFileLength Mod 16384
-
-        ReDim BinaryArray(culZero)
-
-        BinaryArray = dt.Rows(0).Item("Arm2").GetChunk(culZero)
-
-        FilePut(FileNumber, BinaryArray)
-
-        For i = 1 To BufferSize
-            Dim ChankArray(16384) As Object
-            BinaryArray = dt.Rows(0).Item("Arm2").GetChunk(CShort(16384))
-            FilePut(FileNumber, BinaryArray)
-        Next
-
-        FileClose(FileNumber) 'close the  file
-
-        Arm.Item(2).Image = System.Drawing.Image.FromFile("TempImage.tmp")
-        Kill("TempImage.tmp")
+        ' The image column comes whole as a Byte array (a DataRow's value has no ADO ActualSize/GetChunk); it is shown from memory, as
+        ' Image.FromFile kept TempImage.tmp open beside the program (the next write to it was a sharing violation).
+        Arm.Item(2).Image = System.Drawing.Image.FromStream(New IO.MemoryStream(CType(dt.Rows(0).Item("Arm2"), Byte())))
 
         Exit Sub
 Err_Show:
@@ -286,10 +201,7 @@ Err_Show:
 
         Dim nFileNumber As Short
         Dim nFileLength As Integer
-        Dim BufferSize As Short
         Dim BinaryArray() As Byte
-        Dim i As Short
-        Dim culZero As Short
 
         nFileNumber = FreeFile()
 
@@ -303,28 +215,14 @@ Err_Show:
             Exit Sub
         End If
 
-        BufferSize = (nFileLength \ 16384)
-
-        culZero = nFileLength Mod 16384
-
-        dt.Rows(0).Item("Arm2").AppendChunk(DBNull.Value)
-
-        ReDim BinaryArray(culZero)
-
+        ReDim BinaryArray(nFileLength - 1)
         FileGet(nFileNumber, BinaryArray)
-
-        dt.Rows(0).Item("Arm2").AppendChunk(BinaryArray)
-
-        ReDim BinaryArray(16384)
-
-        For i = 1 To BufferSize
-            FileGet(nFileNumber, BinaryArray)
-            dt.Rows(0).Item("Arm2").AppendChunk(BinaryArray)
-        Next
-
         FileClose(nFileNumber)
+        ' The picture goes back to Z_Config as a parameter (a DataRow's value has no ADO AppendChunk, and the table read is not written back).
+        Dim Cmd As New SqlClient.SqlCommand("UPDATE Z_Config SET Arm2 = @Arm", JMPUB.Pub1.MyCn)
+        Cmd.Parameters.Add(New SqlClient.SqlParameter("@Arm", SqlDbType.Image, Integer.MaxValue)).Value = BinaryArray
+        Cmd.ExecuteNonQuery()
 
-        dt = Nothing
 
         Exit Sub
 Err_ins:
