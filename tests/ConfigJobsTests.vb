@@ -343,4 +343,19 @@ Public Class ConfigJobsTests
             Next
         End Try
     End Sub
+    ' A backup asked for without a file name is refused; with a path typed, the server writes a copy of the database there.
+    <Fact>
+    Public Sub BackupWritesACopyOfTheDatabase()
+        Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "backup" & Process.GetCurrentProcess.Id & ".bak")
+        Try
+            AssetJobsTests.Screen("پيكربندي", "تهيه نسخه پشتيبان", Sub(F)
+                Assert.Equal({"نام فايل را انتخاب كنيد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "Command2")))
+                AssetJobsTests.Box(Of Control)(F, "Text1").Text = File
+                Assert.Equal({"اتمام موفقيت آميز تهيه نسخه پشتيبان"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "Command2")))
+            End Sub)
+            Assert.Equal("SQLite format 3", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(File), 0, 15))
+        Finally
+            IO.File.Delete(File)
+        End Try
+    End Sub
 End Class
