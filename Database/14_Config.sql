@@ -203,3 +203,17 @@ BEGIN
     DROP TABLE #Renew
 END
 GO
+-- A user type added is given a row of I_UserTypeInvAllow for each warehouse/branch, not allowed: frmUsersTypeInvAllow only ticks the rows there are.
+CREATE TRIGGER Z_trUserTypeInvAllow ON Z_UserType AFTER INSERT
+AS
+INSERT INTO I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag)
+SELECT i.SysCode, i.UserTypeCode, v.InvCode, 0 FROM inserted i CROSS JOIN Inventory v
+WHERE NOT EXISTS (SELECT 1 FROM I_UserTypeInvAllow a WHERE a.SysCode = i.SysCode AND a.UserTypeCode = i.UserTypeCode AND a.InvCode = v.InvCode)
+GO
+-- Each user type against each detail-account class (frmUserTypeDetailClassAllow): OldExists is set where the pair has its row (updated), else it is inserted.
+CREATE VIEW I_vwUserTypeDetailClassAllow
+AS
+SELECT a.ClassCode AS OldExists, T.SysCode, T.UserTypeCode, T.UserTypeDesc, C.ClassCode, C.ClassDesc, ISNULL(a.AllowFlag, 0) AS AllowFlag
+FROM Z_UserType T CROSS JOIN A_DetailClass C
+LEFT JOIN I_UserTypeDetailClassAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.ClassCode = C.ClassCode
+GO

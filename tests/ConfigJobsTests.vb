@@ -358,4 +358,58 @@ Public Class ConfigJobsTests
             IO.File.Delete(File)
         End Try
     End Sub
+    ' A user type added has each warehouse/branch listed, not allowed; the central warehouse ticked for it on the list is saved, and its user then
+    ' logs in with that branch.
+    <Fact>
+    Public Sub WarehouseTickedForAUserTypeLetsItsUserLogIn()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode = 95 Delete From Z_Users Where UserCode = 95 Delete From I_UserTypeInvAllow Where UserTypeCode = 94 Delete From Z_UserType Where UserTypeCode = 94" &
+                                   " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (95, N'انباردار شعبه', N'test95', N'')" &
+                                   " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 94, N'انباردار')" &
+                                   " Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 94, 95)")
+               End Sub)
+        AssetJobsTests.Screen("پيكربندي", "انبارهاي مجاز انواع كاربر", Sub(F)
+            Dim G = Grid(F, "vsfGoodList")
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "94" AndAlso G.get_TextMatrix(X, 4) = "1" AndAlso G.get_TextMatrix(X, 6) = "3")
+            Assert.Equal("انباردار False انبار مركزي", G.get_TextMatrix(R, 2) & " " & G.get_TextMatrix(R, 3) & " " & G.get_TextMatrix(R, 5))
+            BuyConfigJobsTests.Typed(G, R, 3, "True")
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
+        Assert.Equal("1", BuyConfigJobsTests.Rows("Select InvCode From I_UserTypeInvAllow Where SysCode = 3 And UserTypeCode = 94 And AllowFlag = 1"))
+        Ui.Run(Sub()
+                   InvAcc.DevTools.CloseConnection()
+                   Pub1.SystemID = 3
+                   Pub1.objConnect.SetUserId = "test95"
+                   Pub1.objConnect.SetPass = ""
+                   Dim Result As Short
+                   Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+                   Assert.Equal(1S, Result)
+                   Assert.Equal("1", String.Join(" ", Pub1.ABranch.Rows.Cast(Of DataRow).Select(Function(X) CStr(X("InvCode")))))
+                   InvAcc.DevTools.CloseConnection()
+                   TestDb.LoggedIn()
+               End Sub)
+    End Sub
+
+    ' Each user type against each detail-account class: the customers' class ticked for the sales system's managers is inserted, then unticked
+    ' (its row updated).
+    <Fact>
+    Public Sub DetailClassTickedForAUserTypeIsSavedAndUnticked()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From I_UserTypeDetailClassAllow Where ClassCode = 9171 Delete From A_DetailClass Where ClassCode = 9171 Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9171, N'مشتريان شمال', 2)")
+               End Sub)
+        Dim Kept = Function() BuyConfigJobsTests.Rows("Select SysCode, UserTypeCode, AllowFlag From I_UserTypeDetailClassAllow Where ClassCode = 9171")
+        For Each Allow In {"True", "False"}
+            AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز انواع كاربر", Sub(F)
+                Dim G = Grid(F, "flxList")
+                Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "1" AndAlso G.get_TextMatrix(X, 2) = "1" AndAlso G.get_TextMatrix(X, 4) = "9171")
+                Assert.Equal("مدير سيستم مشتريان شمال", G.get_TextMatrix(R, 3) & " " & G.get_TextMatrix(R, 5))
+                BuyConfigJobsTests.Typed(G, R, 6, Allow)
+                Assert.Equal({"ثبت با موفقيت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+            End Sub)
+            Assert.Equal("1 1 " & Allow, Kept().Split("|"c).Single(Function(X) X.Trim.StartsWith("1 1 ")).Trim)
+        Next
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_UserTypeDetailClassAllow Where ClassCode = 9171 Delete From A_DetailClass Where ClassCode = 9171"))
+    End Sub
 End Class

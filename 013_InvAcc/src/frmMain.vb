@@ -263,6 +263,8 @@ Public Class frmMain
 21|حذف و ثبت مجدد اسناد تغییر وضعیت دریافت و پرداخت|Config|Config.frmRenewRecpaysStatusDocs|
 21|تهيه نسخه پشتيبان|Config|Config.frmBackUp|
 21|ايجاد پارتيشن سال مالي|Config|Config.frmCreatePatition|
+21|انبارهاي مجاز انواع كاربر|Config|Config.frmUsersTypeInvAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_UserTypeInvAllowV
+21|طبقات تفصيل مجاز انواع كاربر|Config|Config.frmUserTypeDetailClassAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeDetailClassAllow
 40|مرور تنظيمات سيستم|Managment|Managment.frmSettingsTree|
 40|روشهاي سيستم|Managment|Managment.frmMethodTreeNet|outcall(1)
 40|ساختار اموال|Managment|Managment.frmMethodTreeNet|outcall(2)
@@ -431,6 +433,7 @@ Public Class frmMain
         Dim T As Type = Type.GetType(Name & ", " & Asm)
         If T Is Nothing Then T = Type.GetType(Near.Namespace & "." & Name & ", " & Asm)
         If T Is Nothing Then T = Type.GetType(Name & ", JMPUB")
+        If T Is Nothing Then T = Type.GetType(Name)
         Return T
     End Function
 

@@ -502,11 +502,38 @@ class Engine
             else foreach (var (x, _) in SplitCommas(t, k + 1, s.B)) Scalar("UPDATE main.__procs SET disabled = @d WHERE name = @n", ("@d", off ? 1 : 0), ("@n", t[x].Last));
             return Flow.Normal;
         }
+        if (s.Kind == "update" && ViewUpdate(s) is Stmt bs) return RunStmt(bs, o);
         if (s.Kind == "insert") trgIdentity = null;
         var trg = s.Kind is "insert" or "update" or "delete" ? Triggers(s) : null;
         if (trg == null || trg.Count == 0) { Sql(s, o); return Flow.Normal; }
         WithTriggers(s, o, trg);
         return Flow.Normal;
+    }
+
+    // UPDATE of a view changes its base table, as SQL Server does where the view's columns named come from one table: the statement
+    // is run on that table with each view column named by its origin (4405 where they come from several).
+    Stmt ViewUpdate(Stmt s)
+    {
+        var t = s.T; string v = t[s.A + 1].Last;
+        if (t[s.A + 1].Is("TOP") || Scalar("SELECT name FROM sqlite_master WHERE type = 'view' AND name = @n COLLATE NOCASE", ("@n", v)) == null) return null;
+        var map = new Dictionary<string, (string tab, string col)>(StringComparer.OrdinalIgnoreCase);
+        using (var c = cn.CreateCommand())
+        {
+            c.CommandText = $"SELECT * FROM {Translator.Quote(v)} WHERE 0";
+            using var r = c.ExecuteReader();
+            foreach (System.Data.DataRow d in r.GetSchemaTable().Rows) if (d["BaseTableName"] is string bt && bt != "") map[(string)d["ColumnName"]] = (bt, (string)d["BaseColumnName"]);
+        }
+        var nt = new List<Tok>(t); string table = null;
+        for (int k = s.A + 2; k < s.B; k++)
+        {
+            var x = t[k]; string n = x.K is K.Word or K.QId ? x.V : x.K == K.Name && x.Parts.Count == 2 && x.Parts[0].V.Equals(v, StringComparison.OrdinalIgnoreCase) ? x.Last : null;
+            if (n == null || !map.TryGetValue(n, out var m) || (k + 1 < s.B && t[k + 1].IsOp("("))) continue;
+            if (table != null && !table.Equals(m.tab, StringComparison.OrdinalIgnoreCase)) throw new SqlError(4405, $"View or function '{v}' is not updatable because the modification affects multiple base tables.");
+            table = m.tab; nt[k] = new Tok { K = K.QId, V = m.col, Line = x.Line };
+        }
+        if (table == null) return null;
+        nt[s.A + 1] = new Tok { K = K.QId, V = table, Line = t[s.A + 1].Line };
+        return new Stmt { Kind = s.Kind, A = s.A, B = s.B, T = nt };
     }
 
     // ---- AFTER triggers: the statement's rows are caught by SQLite row triggers into inserted / deleted, then the T-SQL trigger bodies run ----
