@@ -217,3 +217,27 @@ SELECT a.ClassCode AS OldExists, T.SysCode, T.UserTypeCode, T.UserTypeDesc, C.Cl
 FROM Z_UserType T CROSS JOIN A_DetailClass C
 LEFT JOIN I_UserTypeDetailClassAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.ClassCode = C.ClassCode
 GO
+-- What each user type of a system may use, as the access lists of 014 save it (frmUserTypeBaseTypeAllow, frmUserTypeGoodCategoryAllow,
+-- frmUserTypeFactTypeAllow, frmUserTypeRecDlvTypeAllow); the lists pair each type with each item (views here and, for the base and invoice
+-- types of 17_Managment.sql, at its end): OldExists/RecordExists are set where the pair has its row (updated), else it is inserted.
+CREATE TABLE I_UserTypeBaseTypeAllow (SysCode smallint NOT NULL, UserTypeCode smallint NOT NULL, TypeNo smallint NOT NULL, AllowFlag bit NOT NULL DEFAULT 0, PRIMARY KEY (SysCode, UserTypeCode, TypeNo))
+GO
+CREATE TABLE I_UserTypeGoodCategoryAllow (SysCode smallint NOT NULL, UserTypeCode smallint NOT NULL, CatCode int NOT NULL, AllowFlag bit NOT NULL DEFAULT 0, PRIMARY KEY (SysCode, UserTypeCode, CatCode))
+GO
+CREATE TABLE I_UserTypeFactTypeAllow (SysCode smallint NOT NULL, UserTypeCode smallint NOT NULL, TypeNo smallint NOT NULL, Allow bit NOT NULL DEFAULT 0, PRIMARY KEY (SysCode, UserTypeCode, TypeNo))
+GO
+CREATE TABLE I_UserTypeRecDlvTypeAllow (SysCode smallint NOT NULL, UserTypeCode smallint NOT NULL, RDType smallint NOT NULL, RecDlvType smallint NOT NULL, Allow bit NOT NULL DEFAULT 0,
+    PRIMARY KEY (SysCode, UserTypeCode, RDType, RecDlvType))
+GO
+CREATE VIEW I_vwUserTypeGoodCategoryAllow
+AS
+SELECT a.CatCode AS OldExists, T.SysCode, T.UserTypeCode, T.UserTypeDesc, C.CatCode, C.CatName, ISNULL(a.AllowFlag, 0) AS AllowFlag
+FROM Z_UserType T CROSS JOIN GoodCategory C
+LEFT JOIN I_UserTypeGoodCategoryAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.CatCode = C.CatCode
+GO
+CREATE VIEW I_vwUserTypeRecDlvTypeAllow
+AS
+SELECT a.RecDlvType AS Id, T.SysCode, T.UserTypeCode, T.UserTypeDesc, R.RDType, R.RecDlvType, R.RecDlvTypeDsc, ISNULL(a.Allow, 0) AS Allow, a.RecDlvType AS RecordExists
+FROM Z_UserType T CROSS JOIN GoodRDType R
+LEFT JOIN I_UserTypeRecDlvTypeAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.RDType = R.RDType AND a.RecDlvType = R.RecDlvType
+GO

@@ -156,3 +156,16 @@ UPDATE P_Constant SET SinglFood = ISNULL(SinglFood, 0), SuportFood = ISNULL(Supo
     TrainBoxPrcnt = ISNULL(TrainBoxPrcnt, 0), VacTime = ISNULL(VacTime, 0), AstAdvance = ISNULL(AstAdvance, 0), KarAst = ISNULL(KarAst, 0), CoeIncVac = ISNULL(CoeIncVac, 0),
     MinDayBonAmnt = ISNULL(MinDayBonAmnt, 0), FishReport = ISNULL(FishReport, '')
 GO
+-- 014's access lists of the base and invoice types (see I_UserTypeBaseTypeAllow in 14_Config.sql), over the types defined here.
+CREATE VIEW I_vwUserTypeBaseTypeAllow
+AS
+SELECT a.TypeNo AS OldExists, T.SysCode, T.UserTypeCode, T.UserTypeDesc, B.TypeNo, B.TypeDsc, ISNULL(a.AllowFlag, 0) AS AllowFlag
+FROM Z_UserType T CROSS JOIN BaseType B
+LEFT JOIN I_UserTypeBaseTypeAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.TypeNo = B.TypeNo
+GO
+CREATE VIEW I_vwUserTypeFactTypeAllow
+AS
+SELECT a.TypeNo AS Id, T.SysCode, T.UserTypeCode, T.UserTypeDesc, F.TypeNo, F.TypeDsc, ISNULL(a.Allow, 0) AS Allow, a.TypeNo AS RecordExists
+FROM Z_UserType T CROSS JOIN FactType F
+LEFT JOIN I_UserTypeFactTypeAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.TypeNo = F.TypeNo
+GO

@@ -412,4 +412,30 @@ Public Class ConfigJobsTests
         Next
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_UserTypeDetailClassAllow Where ClassCode = 9171 Delete From A_DetailClass Where ClassCode = 9171"))
     End Sub
+    ' The base types, goods categories, invoice types and receipt types each user type may use: an item ticked for the sales system's managers
+    ' is inserted, then unticked (its row updated).
+    <Fact>
+    Public Sub TypesAndCategoriesTickedForAUserTypeAreSavedAndUnticked()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into BaseType (TypeNo, TypeDsc) Select 1891, N'درخواست آزمون' Where Not Exists (Select 1 From BaseType Where TypeNo = 1891)" &
+                                   " Insert Into FactType (TypeNo, TypeDsc) Select 91, N'فاكتور آزمون' Where Not Exists (Select 1 From FactType Where TypeNo = 91)")
+               End Sub)
+        For Each K In {"انواع مبناي مجاز انواع كاربر|4|1891|6|Select AllowFlag From I_UserTypeBaseTypeAllow Where TypeNo = 1891",
+                       "طبقات كالاي مجاز انواع كاربر|4|1|6|Select AllowFlag From I_UserTypeGoodCategoryAllow Where CatCode = 1",
+                       "انواع صورتحساب مجاز انواع كاربر|4|91|6|Select Allow From I_UserTypeFactTypeAllow Where TypeNo = 91",
+                       "انواع رسيد و تحويل مجاز انواع كاربر|5|101|7|Select Allow From I_UserTypeRecDlvTypeAllow Where RDType = 1 And RecDlvType = 101"}
+            Dim P = K.Split("|"c), Col = CInt(P(1)), AllowCol = CInt(P(3))
+            For Each Allow In {"True", "False"}
+                AssetJobsTests.Screen("پيكربندي", P(0), Sub(F)
+                    Dim G = Grid(F, "flxList")
+                    Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "1" AndAlso G.get_TextMatrix(X, 2) = "1" AndAlso G.get_TextMatrix(X, Col) = P(2))
+                    Assert.Equal("مدير سيستم", G.get_TextMatrix(R, 3))
+                    BuyConfigJobsTests.Typed(G, R, AllowCol, Allow)
+                    Assert.Equal({"ثبت با موفقيت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+                End Sub)
+                Assert.Equal(Allow, BuyConfigJobsTests.Rows(P(4) & " And SysCode = 1 And UserTypeCode = 1"))
+            Next
+        Next
+    End Sub
 End Class

@@ -265,6 +265,10 @@ Public Class frmMain
 21|ايجاد پارتيشن سال مالي|Config|Config.frmCreatePatition|
 21|انبارهاي مجاز انواع كاربر|Config|Config.frmUsersTypeInvAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_UserTypeInvAllowV
 21|طبقات تفصيل مجاز انواع كاربر|Config|Config.frmUserTypeDetailClassAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeDetailClassAllow
+21|انواع مبناي مجاز انواع كاربر|Config|Config.frmUserTypeBaseTypeAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeBaseTypeAllow
+21|طبقات كالاي مجاز انواع كاربر|Config|Config.frmUserTypeGoodCategoryAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeGoodCategoryAllow
+21|انواع صورتحساب مجاز انواع كاربر|Config|Config.frmUserTypeFactTypeAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeFactTypeAllow
+21|انواع رسيد و تحويل مجاز انواع كاربر|Config|Config.frmUserTypeRecDlvTypeAllow|backCall(Select * From I_vwUserTypeRecDlvTypeAllow)
 40|مرور تنظيمات سيستم|Managment|Managment.frmSettingsTree|
 40|روشهاي سيستم|Managment|Managment.frmMethodTreeNet|outcall(1)
 40|ساختار اموال|Managment|Managment.frmMethodTreeNet|outcall(2)
