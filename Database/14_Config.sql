@@ -241,3 +241,9 @@ SELECT a.RecDlvType AS Id, T.SysCode, T.UserTypeCode, T.UserTypeDesc, R.RDType, 
 FROM Z_UserType T CROSS JOIN GoodRDType R
 LEFT JOIN I_UserTypeRecDlvTypeAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.RDType = R.RDType AND a.RecDlvType = R.RecDlvType
 GO
+-- The detail classes each subsidiary account takes (frmAstIdentDetailAllow ticks the pairs there are), with their names.
+CREATE VIEW A_vwAstDetAllow
+AS
+SELECT D.AstAccCode, A.AstAccDesc, D.ClassCode, C.ClassDesc, D.AllowFlag
+FROM A_AstDetAllow D INNER JOIN A_AstAccIdent A ON A.AstAccCode = D.AstAccCode INNER JOIN A_DetailClass C ON C.ClassCode = D.ClassCode
+GO

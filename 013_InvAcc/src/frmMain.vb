@@ -269,6 +269,7 @@ Public Class frmMain
 21|طبقات كالاي مجاز انواع كاربر|Config|Config.frmUserTypeGoodCategoryAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeGoodCategoryAllow
 21|انواع صورتحساب مجاز انواع كاربر|Config|Config.frmUserTypeFactTypeAllow|InvAcc.Dsc_Srch.BackCallQuery=Select * From I_vwUserTypeFactTypeAllow
 21|انواع رسيد و تحويل مجاز انواع كاربر|Config|Config.frmUserTypeRecDlvTypeAllow|backCall(Select * From I_vwUserTypeRecDlvTypeAllow)
+21|طبقات تفصيل مجاز حسابهاي معين|Config|Config.frmAstIdentDetailAllow|backCall(Select * From A_vwAstDetAllow)
 40|مرور تنظيمات سيستم|Managment|Managment.frmSettingsTree|
 40|روشهاي سيستم|Managment|Managment.frmMethodTreeNet|outcall(1)
 40|ساختار اموال|Managment|Managment.frmMethodTreeNet|outcall(2)
