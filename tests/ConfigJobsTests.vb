@@ -161,9 +161,9 @@ Public Class ConfigJobsTests
         Assert.Equal("31101", BuyConfigJobsTests.Rows("Select Distinct Ast From p_DSalaryAcc2"))
     End Sub
 
-    ' Two cost groups added below the list (the Down key on its last row) and the first one renamed are saved.
+    ' Two cost groups added below the list (the Down key on its last row) and the first one renamed are saved; one deleted (the Delete key) is gone.
     <Fact>
-    Public Sub CostGroupsAreAddedAndRenamed()
+    Public Sub CostGroupsAreAddedRenamedAndDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From P_CostAstGroup Where AstGroupCode > 1")
@@ -180,8 +180,11 @@ Public Class ConfigJobsTests
             Next
             BuyConfigJobsTests.Typed(G, 1, 1, "عمومي ستاد")
             Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+            G.Row = 3
+            Assert.Equal({"آیا سطر فوق حذف شود؟"}, AssetJobsTests.Shown(Sub() Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))))
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
         End Sub)
-        Assert.Equal("1 عمومي ستاد | 2 اداري | 3 توليد", Kept())
+        Assert.Equal("1 عمومي ستاد | 2 اداري", Kept())
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From P_CostAstGroup Where AstGroupCode > 1 Update P_CostAstGroup Set AstGroupDesc = N'عمومي' Where AstGroupCode = 1"))
     End Sub
     ' A good's code changed on Config's code-change screen is changed in its stock rows too; a new code already in use is refused.

@@ -20,6 +20,10 @@ Private Sub grdDataGrid_KeyDown(sender As Object, e As System.Windows.Forms.KeyE
 			If MsgBox("آیا سطر فوق حذف شود؟", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 				' Keeps the header rows from being removed.
 				If grdDataGrid.Row >= grdDataGrid.FixedRows Then
+					' The group goes from the table too: Save writes only the rows left in the grid.
+					Dim Cmd As New SqlClient.SqlCommand("DELETE FROM P_CostAstGroup WHERE AstGroupCode = @Code", JMPUB.Pub1.MyCn)
+					Cmd.Parameters.AddWithValue("@Code", Val(grdDataGrid.TextMatrix(grdDataGrid.Row, 0)))
+					Cmd.ExecuteNonQuery()
 					grdDataGrid.RemoveItem(grdDataGrid.Row)
 				End If
 			End If
