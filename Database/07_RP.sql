@@ -479,3 +479,74 @@ RETURNS TABLE
 AS
 RETURN (SELECT Part FROM dbo.fnSplitString(@List, @Delimiter))
 GO
+-- Branch commission (frmCalcporsant): the monthly sheet of a branch (InvCode), one row per line of the screen (Row 1-21; Margin is a
+-- line's amount, MarginPer the totals: row 21 the amount payable), with the lists its amounts were picked from and the manager (DetailCode).
+CREATE TABLE A_BranchPoorsant (
+    FinancYear nvarchar(4) NOT NULL,
+    Month int NOT NULL,
+    InvCode int NOT NULL,
+    Row int NOT NULL,
+    [Desc] nvarchar(500) NULL,
+    PriceSale_S float NULL,
+    PriceSale_B float NULL,
+    Margin float NULL,
+    MarginPer float NULL,
+    Cheqs nvarchar(4000) NULL,
+    PCodes nvarchar(4000) NULL,
+    Costs nvarchar(4000) NULL,
+    Facts nvarchar(4000) NULL,
+    Docs nvarchar(4000) NULL,
+    DetailCode int NULL,
+    TempDocNo int NULL,
+    idAutoDoc int NULL,
+    PRIMARY KEY (FinancYear, Month, InvCode, Row)
+)
+GO
+-- Every cheque (DevType 1) with its last status change up to @Date, its branch (the branch's detail code, as the voucher keeps it) and id.
+CREATE FUNCTION dbo.rcp_grPayCheqItemsLastStatus (@Date int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT R.idRP, R.FinancYear, R.DevID, R.RPCode, R.ReceiveNo, R.CheqNo, R.strCheqDate AS StrCheqDate, R.cheqDate AS CheqDate, R.Price, R.Branch, R.DetailCode2,
+       S.StatusCode, T.StatusName, S.StatusDate, S.StrStatusDate
+FROM RecPay R
+JOIN R_Device D ON D.DevID = R.DevID AND D.DevType = 1
+JOIN R_RPStatus S ON S.idStatus = (SELECT TOP 1 S2.idStatus FROM R_RPStatus S2 WHERE S2.idRP = R.idRP AND ISNULL(S2.StatusDate, 0) <= @Date ORDER BY S2.StatusDate DESC, S2.idStatus DESC)
+LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode
+)
+GO
+-- The commission is booked on its expense account against the amount payable to the branch's manager.
+INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 8, N'هزينه ها', 2 WHERE NOT EXISTS (SELECT 1 FROM A_AccGroup WHERE GrpCode = 8)
+INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 81, N'هزينه هاي عملياتي', 8 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 81)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 811, N'هزينه هاي فروش', 81, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 811)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 81101, N'هزينه پورسانت شعب', 811, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 81101)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 322, N'حسابهاي پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 322)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32201, N'پورسانت پرداختني شعب', 322, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32201)
+GO
+-- The voucher of a saved commission sheet (frmCalcporsant): the amount payable (row 21) debited on the commission expense on the branch's
+-- cost centre and credited to the manager (the sheet's DetailCode), a negative amount the other way round, dated the month's last day, on
+-- the next temporary number; @AutoFlag 0 leaves it editable. The sheet keeps the voucher; an amount of 0 is refused.
+CREATE PROCEDURE A_spBranchPoorsant @FinancYear nvarchar(4), @Month int, @InvCode int, @SysCode smallint, @UserCode int, @AutoFlag smallint
+AS
+DECLARE @Pay decimal(18,0), @Detail int, @Branch int, @No int, @Date int, @Desc nvarchar(500), @idAutoDoc int
+SELECT @Pay = ROUND(ISNULL(MarginPer, 0), 0), @Detail = DetailCode FROM A_BranchPoorsant WHERE FinancYear = @FinancYear AND Month = @Month AND InvCode = @InvCode AND Row = 21
+IF ISNULL(@Pay, 0) = 0
+BEGIN
+    RAISERROR (N'مبلغ قابل پرداخت صفر است', 16, 1)
+    RETURN
+END
+SELECT @Branch = DetailCode, @Desc = N'پورسانت ' + InvName + N' ماه ' + CAST(@Month AS nvarchar(2)) + N' سال ' + @FinancYear FROM Inventory WHERE InvCode = @InvCode
+SET @Date = dbo.DtoN(@FinancYear + CASE WHEN @Month < 10 THEN N'/0' ELSE N'/' END + CAST(@Month AS nvarchar(2)) + CASE WHEN @Month < 7 THEN N'/31' WHEN @Month < 12 THEN N'/30' ELSE N'/29' END)
+SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+VALUES (@FinancYear, @No, @Desc, @Date, dbo.NtoD(@Date), @AutoFlag, @SysCode, @UserCode)
+INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @SysCode, @FinancYear, @No)
+SET @idAutoDoc = SCOPE_IDENTITY()
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, TotalAccCode, AstAccCode, NULLIF(@Branch, 0), @Desc, CASE WHEN @Pay > 0 THEN @Pay ELSE 0 END, CASE WHEN @Pay < 0 THEN -@Pay ELSE 0 END
+FROM A_AstAccIdent WHERE AstAccCode = 81101
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, TotalAccCode, AstAccCode, NULLIF(@Detail, 0), NULLIF(@Branch, 0), @Desc, CASE WHEN @Pay < 0 THEN -@Pay ELSE 0 END, CASE WHEN @Pay > 0 THEN @Pay ELSE 0 END
+FROM A_AstAccIdent WHERE AstAccCode = 32201
+UPDATE A_BranchPoorsant SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE FinancYear = @FinancYear AND Month = @Month AND InvCode = @InvCode
+GO

@@ -307,12 +307,14 @@ IF COL_LENGTH('Fact', 'AddTotal') IS NULL ALTER TABLE Fact ADD AddTotal float NO
 GO
 IF COL_LENGTH('FactItem1', 'AddPercent') IS NULL ALTER TABLE FactItem1 ADD AddPercent float NOT NULL DEFAULT 0, RedPercent float NOT NULL DEFAULT 0, Bfee float NULL, RD_UID int NULL
 GO
--- Invoice lines with their header, the names of customer (DetailCode1) and visitor (DetailCode2) and the invoice's month.
+-- Invoice lines with their header, the names of customer (DetailCode1) and visitor (DetailCode2) and the invoice's month; FactSign -1 a return,
+-- Bfee the line's cost price; SaleFlag 1 an invoice of the sales system (Fact keeps no other).
 CREATE VIEW FactV
 AS
 SELECT f.TypeNo, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc AS DetailDesc1, f.DetailCode2, d2.DetailAccDesc AS DetailDesc2,
     f.FactPrice, f.AddTotal, f.RedTotal, f.GoodTotal, f.TempDocNo, f.TGCode, f.BaseTypeNo, f.BaseYear, f.BaseNo, f.idGRDB, f.UserCode, f.PrintCount,
-    i.FactRowId, i.GoodCode, i.Amount, i.SecondAmount, i.Fee AS fee, i.Price, i.AddPercent, i.RedPercent, i.RowDesc, CAST(SUBSTRING(f.StrDate, 6, 2) AS int) AS [month]
+    i.FactRowId, i.GoodCode, i.Amount, i.SecondAmount, i.Fee AS fee, i.Price, i.AddPercent, i.RedPercent, i.RowDesc, CAST(SUBSTRING(f.StrDate, 6, 2) AS int) AS [month],
+    f.FactSign, i.TotPrice, i.Bfee, 1 AS SaleFlag
 FROM Fact f
 LEFT JOIN FactItem1 i ON i.TypeNo = f.TypeNo AND i.FinancYear = f.FinancYear AND i.FactNo = f.FactNo
 LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1

@@ -468,6 +468,19 @@ UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'Tax', Tax FROM
 UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'Advance', Advance FROM P_Fish
 UNION ALL SELECT Yeeaar, Moonth, Pcode, AstGroupCode, CostCode, N'NetPay', NetPay FROM P_Fish
 GO
+-- A person's payslip as earnings (PDType 0) and deductions (PDType 1), each with its title: the month's pay fields and non-continuous items
+-- (the branch commission's salary detail, frmCalcporsant, adds the employer's and unemployment insurance itself).
+CREATE VIEW P_FishField AS
+SELECT Yeeaar, Moonth, Pcode AS PCode, 0 AS PDType, N'حقوق و مزايا' AS PDDesc, WorkPay AS InAmount FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 0, N'اضافه كاري', OverPay FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 0, N'شب كاري', NightPay FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 0, N'جمعه كاري', FridayPay FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 1, N'كسر غيبت', AbsenceDed FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 1, N'بيمه سهم كارمند', EmpIns FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 1, N'ماليات', Tax FROM P_Fish
+UNION ALL SELECT Yeeaar, Moonth, Pcode, 1, N'مساعده', Advance FROM P_Fish
+UNION ALL SELECT N.Yeeaar, N.Moonth, N.PCode, N.PDType, D.PDDesc, N.InAmount FROM P_NCPayDef N JOIN P_NcPayDefId D ON D.PDType = N.PDType AND D.PDCode = N.PDCode
+GO
 -- Salary voucher lines: each field debited on its account for the person's cost group (p_DSalaryAcc1, by cost centre) and credited on its
 -- account (p_DSalaryAcc2; advance and net pay per person); each non-continuous item on its account for the group (P_NCPayDefIdAst, else
 -- P_NcPayDefId.AstAcc), earnings debited and deductions credited. Rounding the lines leaves at most a rial a line, put on the first debit.

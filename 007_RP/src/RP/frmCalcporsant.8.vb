@@ -31,10 +31,10 @@ Partial Friend Class frmCalcporsant
         Next
         GV.SetRowCellValue(6, "Margin", MGv)
         GV.SetRowCellValue(7, "MarginPer", MGVB)
-        GV.SetRowCellValue(18, "MarginPer", MGP)
-        GV.SetRowCellValue(19, "MarginPer", MGVB - MGP)
-        GV.SetRowCellValue(20, "MarginPer", MGPP)
-        GV.SetRowCellValue(21, "MarginPer", MGVB - MGP + MGPP)
+        GV.SetRowCellValue(17, "MarginPer", MGP)
+        GV.SetRowCellValue(18, "MarginPer", MGVB - MGP)
+        GV.SetRowCellValue(19, "MarginPer", MGPP)
+        GV.SetRowCellValue(20, "MarginPer", MGVB - MGP + MGPP)
 
     End Sub
 

@@ -1,0 +1,103 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet and its voucher.
+Public Class RPJobs3Tests
+    Private Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   For Each Old As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.Name = "frmMain").ToList()
+                       Old.Dispose()
+                   Next
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "دريافت و پرداخت").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
+                       Dim Before = Application.OpenForms.Cast(Of Form).ToList()
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim F = If(M.MdiChildren.SingleOrDefault(), Application.OpenForms.Cast(Of Form).Except(Before).Single())
+                       Try
+                           Check(F)
+                       Finally
+                           F.Close()
+                       End Try
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ' Answers each message box of the action with its first button (Yes, OK), returning their texts.
+    Private Shared Function Yes(ByVal Act As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Dim Tm As New Timer With {.Interval = 300}
+        AddHandler Tm.Tick, Sub()
+                                For Each B As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.GetType.Name.Contains("MessageBox")).ToList()
+                                    Texts.Add(CStr(B.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(B)))
+                                    B.Controls.OfType(Of Button).First.PerformClick()
+                                Next
+                            End Sub
+        Tm.Start()
+        Try
+            Act()
+        Finally
+            Tm.Dispose()
+        End Try
+        Return Texts
+    End Function
+
+    Private Shared Function Lines(ByVal Sql As String) As String
+        Return String.Join(" ", SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(R) String.Join(":", R.ItemArray.Select(Function(V) If(TypeOf V Is Double Or TypeOf V Is Decimal, CDec(V).ToString("0"), Convert.ToString(V))))))
+    End Function
+
+    ' Branch 9801's sheet for the third month: a branch must be chosen; the branch's bounced cheque and its manager's pay are offered; the
+    ' sales margin is the branch's share (50%) of sales less their cost, the totals give the amount payable (row 21); the sheet is saved,
+    ' restored as saved and saved again in its place.
+    <Fact>
+    Public Sub BranchCommissionSheetTotalsTheAmountPayableAndIsSavedAndRestored()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_BranchPoorsant Where InvCode = 9801 Delete From Inventory Where InvCode = 9801 Delete From A_DetailAccIdent Where DetailAccCode = 9801 " &
+                        "Delete From P_Fish Where Pcode = 9801 Delete From P_Personel Where Pcode = 9801 Delete From R_RPStatus Where ReceiveNo = 9801 Delete From RecPay Where ReceiveNo = 9801 " &
+                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9801, N'شعبه پورسانت آزمون', 1) " &
+                        "Insert Into Inventory (InvCode, InvName, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SalesAllow) Values (9801, N'شعبه پورسانت آزمون', 9801, 1, 0, 2, 1, 1) " &
+                        "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType, Karmand, ShiftCode) Values (9801, N'مدير', N'شعبه', 0, 0, 1, 0, 0) " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, WorkPay, EmpIns, BossIns, IdelIns, Tax, NetPay) Values (1405, 3, 9801, 9801, 450000, 30000, 60000, 10000, 20000, 400000) " &
+                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate, Branch, lastStatus) Values (N'1405', 1, 9801, 1, " & DateConvert.DtoN("1405/03/02") & ", N'1405/03/02', 500000, 980101, N'1405/03/10', 9801, 3) " &
+                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9801, 1, ReceiveDate, StrReceiveDate From RecPay Where DevID = 1 And ReceiveNo = 9801 " &
+                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9801, 3, " & DateConvert.DtoN("1405/03/12") & ", N'1405/03/12' From RecPay Where DevID = 1 And ReceiveNo = 9801")
+        FromRibbon("پورسانت شعب", Sub(G)
+            Dim F = CType(G, RP.frmCalcporsant)
+            Dim Months = CType(Members.Field(F, "_FMonth"), ComboBox)
+            Dim Branches = CType(Members.Field(F, "_ChkComboInv"), DevExpress.XtraEditors.CheckedComboBoxEdit)
+            Dim Managers = CType(Members.Field(F, "_CmbDetailCode"), ComboBox)
+            Months.SelectedIndex = 2
+            Assert.Equal("1405/03/31", F.TxtTdate.Text)
+            Assert.Equal({"شعبه مشخص نشده است"}, Dialogs.Answering(Sub() F.CmdRet.PerformClick()))
+            Branches.SetEditValue("9801")
+            Assert.Empty(Dialogs.Answering(Sub() F.CmdRet.PerformClick()))
+            Assert.Equal(21, F.GV.RowCount)
+            Assert.Equal("980101:500000:برگشتي", Lines0(CType(Members.Field(F, "CheqTable"), DataTable), "CheqNo", "Price", "StatusName"))
+            Assert.Equal("9801", Convert.ToString(Managers.SelectedValue))
+            F.GV.SetRowCellValue(2, "PriceSale_S", 10000000.0)
+            F.GV.SetRowCellValue(2, "PriceSale_B", 8000000.0)
+            F.GV.SetRowCellValue(4, "Margin", 500000.0)
+            F.GV.SetRowCellValue(9, "Margin", 400000.0)
+            Assert.Equal(1000000.0, CDbl(F.GV.GetRowCellValue(2, "Margin")))
+            Assert.Equal(1100000.0, CDbl(F.GV.GetRowCellValue(20, "MarginPer")))
+            Assert.Equal({".ثبت انجام شد"}, Yes(Sub() F.CmdSave.PerformClick()))
+            Assert.Equal("1:0 3:1000000 5:500000 7:500000 10:400000 21:1100000", Lines("Select Row, Coalesce(Nullif(Margin, 0), MarginPer) From A_BranchPoorsant Where FinancYear = N'1405' And Month = 3 And InvCode = 9801 And (Row In (1, 21) Or Margin <> 0) Order By Row"))
+            Assert.Equal({"برای ماه فوق اطلاعات پورسانت موجود است اطلاعات بازیابی گردد؟ "}, Yes(Sub() F.CmdRet.PerformClick()))
+            Assert.Equal(1000000.0, CDbl(F.GV.GetRowCellValue(2, "Margin")))
+            Assert.Equal(1100000.0, CDbl(F.GV.GetRowCellValue(20, "MarginPer")))
+            Assert.Equal({".ثبت انجام شد"}, Yes(Sub() F.CmdSave.PerformClick()))
+            Assert.Equal(21, CInt(TestDb.Scalar("Select Count(*) From A_BranchPoorsant Where FinancYear = N'1405' And Month = 3 And InvCode = 9801")))
+        End Sub)
+        SQLLib.ExecuteX("Delete From A_BranchPoorsant Where InvCode = 9801 Delete From Inventory Where InvCode = 9801 Delete From P_Fish Where Pcode = 9801 Delete From R_RPStatus Where ReceiveNo = 9801 Delete From RecPay Where ReceiveNo = 9801")
+    End Sub
+
+    Private Shared Function Lines0(ByVal T As DataTable, ParamArray Cols() As String) As String
+        Return String.Join(" ", T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(":", Cols.Select(Function(C) If(TypeOf R(C) Is Double Or TypeOf R(C) Is Decimal, CDec(R(C)).ToString("0"), Convert.ToString(R(C)))))))
+    End Function
+End Class
