@@ -304,7 +304,8 @@ SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail,
 FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
--- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
+-- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque. The received cheque is device 2
+-- (the references, frmDevRef, list device 2; the invoices' credit days, frmFactCreditDays, take device 2 in status 3 as bounced).
 -- Each is booked on its account (cheques received, cheques payable, the cash box for cash); the ribbon opens cash as DevType 0.
 -- A paid cheque names its bank (Detail2, the detail accounts of the bank class type 26) and goes to the bank reconciliation (BankFlag).
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 112, N'اسناد دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 112)
@@ -314,17 +315,17 @@ INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 3, N'بدهي ها', 1
 INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 32, N'بدهي هاي جاري', 3 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 32)
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 321, N'اسناد پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 321)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32101, N'اسناد پرداختني', 321, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32101)
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, Detail2Name, BankFlag, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 32101, 26, N'بانك', 1, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, Detail2Name, BankFlag, DocOpCode, no1Desc, dateName) VALUES (1, N'چك پرداختي', 1, 2, 32101, 26, N'بانك', 1, 402, N'شماره چك', N'تاريخ سررسيد')
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 11101, 2, 403)
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 11101, 2, 404)
 GO
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'در جريان وصول', 1, 401)
 -- A later status is booked on its own account: a cheque collected or paid goes to the bank, a bounced one back to the customer.
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 2, N'وصول شده', 0, 401, 11102)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 3, N'برگشتي', 0, 401, 11301)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 2, N'پاس شده', 0, 402, 11102)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 2, N'وصول شده', 0, 401, 11102)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 3, N'برگشتي', 0, 401, 11301)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'صادر شده', 1, 402)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 2, N'پاس شده', 0, 402, 11102)
 -- Cash has one status; frmRecPay_new takes a non-cheque device's DocOpCode from it.
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (3, 1, N'دريافت شده', 1, 403)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (4, 1, N'پرداخت شده', 1, 404)
@@ -351,9 +352,9 @@ AS
 SELECT S.DevID, S.StatusCode, S.StatusName FROM R_StatusType S
 WHERE EXISTS (SELECT 1 FROM R_StatusChange C WHERE C.DevID = S.DevID AND C.FStatus = S.StatusCode)
 GO
-INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
-INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (1, 1, 3, N'مشتري')
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (2, 1, 3, N'مشتري')
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
 GO
 -- Instruments of a bank as the bank reconciliation (frmBankDif) lists them; BankDif as the number its grid compares with 0, BankDate the date the bank cleared it.
 CREATE VIEW RecPayHV

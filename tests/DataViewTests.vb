@@ -116,10 +116,10 @@ Public Class DataViewTests
     <Fact>
     Public Sub StatusChangeArchiveListsTheChequesLastStatus()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("If Not Exists (Select * From RecPay Where FinancYear = N'1405' And DevID = 1 And ReceiveNo = 9101) Begin " &
-                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate) Values (N'1405', 1, 9101, 1, 20100, N'1405/01/11', 500, 778899, N'1405/02/01') " &
-                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, FinancYear, DevID, ReceiveNo, 1, 20100, N'1405/01/11' From RecPay Where FinancYear = N'1405' And DevID = 1 And ReceiveNo = 9101 " &
-                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, FinancYear, DevID, ReceiveNo, 2, 20110, N'1405/01/21' From RecPay Where FinancYear = N'1405' And DevID = 1 And ReceiveNo = 9101 End")
+        SQLLib.ExecuteX("If Not Exists (Select * From RecPay Where FinancYear = N'1405' And DevID = 2 And ReceiveNo = 9101) Begin " &
+                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate) Values (N'1405', 2, 9101, 1, 20100, N'1405/01/11', 500, 778899, N'1405/02/01') " &
+                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, FinancYear, DevID, ReceiveNo, 1, 20100, N'1405/01/11' From RecPay Where FinancYear = N'1405' And DevID = 2 And ReceiveNo = 9101 " &
+                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, FinancYear, DevID, ReceiveNo, 2, 20110, N'1405/01/21' From RecPay Where FinancYear = N'1405' And DevID = 2 And ReceiveNo = 9101 End")
         Listed("مرور تغيير وضعيتها", "ReceiveNo", 9101, Sub(D)
             Assert.Equal("وصول شده", D.EqGrid.GetFocusedRowCellValue("StatusName"))
             Assert.Equal(778899L, CLng(D.EqGrid.GetFocusedRowCellValue("CheqNo")))

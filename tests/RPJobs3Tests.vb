@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet and its voucher.
+' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand.
 Public Class RPJobs3Tests
     Private Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
@@ -64,9 +64,9 @@ Public Class RPJobs3Tests
                         "Insert Into Inventory (InvCode, InvName, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SalesAllow) Values (9801, N'شعبه پورسانت آزمون', 9801, 1, 0, 2, 1, 1) " &
                         "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType, Karmand, ShiftCode) Values (9801, N'مدير', N'شعبه', 0, 0, 1, 0, 0) " &
                         "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, WorkPay, EmpIns, BossIns, IdelIns, Tax, NetPay) Values (1405, 3, 9801, 9801, 450000, 30000, 60000, 10000, 20000, 400000) " &
-                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate, Branch, lastStatus) Values (N'1405', 1, 9801, 1, " & DateConvert.DtoN("1405/03/02") & ", N'1405/03/02', 500000, 980101, N'1405/03/10', 9801, 3) " &
-                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9801, 1, ReceiveDate, StrReceiveDate From RecPay Where DevID = 1 And ReceiveNo = 9801 " &
-                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9801, 3, " & DateConvert.DtoN("1405/03/12") & ", N'1405/03/12' From RecPay Where DevID = 1 And ReceiveNo = 9801")
+                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate, Branch, lastStatus) Values (N'1405', 2, 9801, 1, " & DateConvert.DtoN("1405/03/02") & ", N'1405/03/02', 500000, 980101, N'1405/03/10', 9801, 3) " &
+                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 2, 9801, 1, ReceiveDate, StrReceiveDate From RecPay Where DevID = 2 And ReceiveNo = 9801 " &
+                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 2, 9801, 3, " & DateConvert.DtoN("1405/03/12") & ", N'1405/03/12' From RecPay Where DevID = 2 And ReceiveNo = 9801")
         FromRibbon("پورسانت شعب", Sub(G)
             Dim F = CType(G, RP.frmCalcporsant)
             Dim Months = CType(Members.Field(F, "_FMonth"), ComboBox)
@@ -95,6 +95,23 @@ Public Class RPJobs3Tests
             Assert.Equal(21, CInt(TestDb.Scalar("Select Count(*) From A_BranchPoorsant Where FinancYear = N'1405' And Month = 3 And InvCode = 9801")))
         End Sub)
         SQLLib.ExecuteX("Delete From A_BranchPoorsant Where InvCode = 9801 Delete From Inventory Where InvCode = 9801 Delete From P_Fish Where Pcode = 9801 Delete From R_RPStatus Where ReceiveNo = 9801 Delete From RecPay Where ReceiveNo = 9801")
+    End Sub
+
+    ' A customer's cheque entered by hand on the receipt screen is one the references (frmDevRef, which lists device 2) list, in its
+    ' first status, on the branch it was entered for.
+    <Fact>
+    Public Sub ReceivedChequeEnteredByHandIsListedInTheReferences()
+        RPJobsTests.Seeded()
+        Dim No = RPJobsTests.ChequeReceived("980201", 650000)
+        Dim Branch = TestDb.Scalar("Select Branch From RecPay Where DevID = 2 And ReceiveNo = " & No).ToString
+        FromRibbon("تعیین ارجاء با وسیله (جک واخواستی یا دایره حقوقی)", Sub(G)
+            Dim F = CType(G, RP.frmDevRef)
+            F.mskFromDate.Text = "1405/01/01"
+            F.MskTodate.Text = "1405/12/29"
+            CType(Members.Field(F, "_ChkComboInv"), DevExpress.XtraEditors.CheckedComboBoxEdit).SetEditValue(Branch)
+            Assert.Empty(Dialogs.Answering(Sub() F.CmdRet.PerformClick()))
+            Assert.Equal("650000:در جريان وصول", Lines0(CType(F.Grid.DataSource, DataTable).Select("CheqNo = 980201").CopyToDataTable(), "Price", "StatusName"))
+        End Sub)
     End Sub
 
     Private Shared Function Lines0(ByVal T As DataTable, ParamArray Cols() As String) As String

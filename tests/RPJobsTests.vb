@@ -5,7 +5,7 @@ Imports Xunit
 ' 007_RP as its ribbon tab "دريافت و پرداخت" opens it: receipts and payments with their vouchers, cheque statuses, cheque books, banks, sources and uses.
 Public Class RPJobsTests
     ' A customer, a supplier and a bank (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
-    Private Shared Sub Seeded()
+    Friend Shared Sub Seeded()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9412) Delete From RecPayType Where RPID In (9401, 9402) " &
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9412, N'بانك صادرات جاري', 26) " &
@@ -89,12 +89,12 @@ Public Class RPJobsTests
             F.SerialNo.Text = "1234567890123456"
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
             Assert.Equal("11301:9402:3000000:0 32101:9412:0:3000000", Voucher(F))
-            Assert.Equal("940201 1405/11/20 1", String.Join(" ", SQLLib.SelectX("Select R.CheqNo, R.strCheqDate, S.StatusCode From RecPay R Inner Join R_RPStatus S On S.idRP = R.idRP Where R.DevID = 2 And R.ReceiveNo = " & Val(F.ReceiveNo.Text)).Rows(0).ItemArray))
+            Assert.Equal("940201 1405/11/20 1", String.Join(" ", SQLLib.SelectX("Select R.CheqNo, R.strCheqDate, S.StatusCode From RecPay R Inner Join R_RPStatus S On S.idRP = R.idRP Where R.DevID = 1 And R.ReceiveNo = " & Val(F.ReceiveNo.Text)).Rows(0).ItemArray))
         End Sub)
     End Sub
 
     ' A received cheque of the customer entered from the ribbon's receipt screen; returns its receipt number.
-    Private Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal) As Integer
+    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal) As Integer
         Dim No = 0
         FromRibbon("دريافت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
@@ -125,9 +125,9 @@ Public Class RPJobsTests
             Assert.Empty(Shown(Sub() F.cnb1.PerformClick()))
             Assert.Equal({"اتمام عملیات"}, Shown(Sub() F.cmdOk.PerformClick()))
         End Sub)
-        Assert.Equal(2, CInt(TestDb.Scalar("Select lastStatus From RecPay Where DevID = 1 And ReceiveNo = " & No)))
+        Assert.Equal(2, CInt(TestDb.Scalar("Select lastStatus From RecPay Where DevID = 2 And ReceiveNo = " & No)))
         Assert.Equal("11102:1200000:0 11201:0:1200000", String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Inner Join RecPay R On R.idRP = S.idRP " &
-                                                                        "Where R.DevID = 1 And R.ReceiveNo = " & No & " And S.StatusCode = 2 Order By I.DebtPrice Desc").Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & ":" & CDec(R(2)))))
+                                                                        "Where R.DevID = 2 And R.ReceiveNo = " & No & " And S.StatusCode = 2 Order By I.DebtPrice Desc").Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & ":" & CDec(R(2)))))
     End Sub
 
     ' Types a cell of a classic grid as a user does: starts its editor, writes, ends the edit.
@@ -262,7 +262,7 @@ Public Class RPJobsTests
             Assert.Equal("4100000", F.fgList.TextMatrix(R, 3))
             Typed(F.fgList, R, 5, "1")
         End Sub)
-        Assert.True(CBool(TestDb.Scalar("Select BankDif From RecPay Where DevID = 2 And CheqNo = 940501")))
+        Assert.True(CBool(TestDb.Scalar("Select BankDif From RecPay Where DevID = 1 And CheqNo = 940501")))
     End Sub
 
     <Fact>
@@ -284,7 +284,7 @@ Public Class RPJobsTests
             F.EqGrid.SetRowCellValue(R, "BankDate", "1405/11/05")
             Assert.Equal({"آيا مطمئن هستيد؟", "اطلاعات ثبت شد"}, Shown(Sub() F.cmdSave.PerformClick()))
         End Sub)
-        Assert.Equal("940601:False: 940602:True:1405/11/05", String.Join(" ", SQLLib.SelectX("Select CheqNo, BankDif, IsNull(BankDifDateStr, '') From RecPay Where DevID = 2 And CheqNo In (940601, 940602) Order By CheqNo").Rows.Cast(Of DataRow).
+        Assert.Equal("940601:False: 940602:True:1405/11/05", String.Join(" ", SQLLib.SelectX("Select CheqNo, BankDif, IsNull(BankDifDateStr, '') From RecPay Where DevID = 1 And CheqNo In (940601, 940602) Order By CheqNo").Rows.Cast(Of DataRow).
                                                                             Select(Function(R) String.Join(":", R.ItemArray))))
     End Sub
 
@@ -548,7 +548,7 @@ Public Class RPJobsTests
             F.Branch.SelectedIndex = 0
             Row(F, 9401, "مشتري نقدي", 615000, "چك اقساط")
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
-            Dim Id = TestDb.Scalar("Select idRP From RecPay Where DevID = 1 And CheqNo = 940801")
+            Dim Id = TestDb.Scalar("Select idRP From RecPay Where DevID = 2 And CheqNo = 940801")
             Dim Auto = TestDb.Scalar("Select idAutoDoc From RecPay Where idRP = " & Id)
             Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto)))
             Assert.Equal({"آيا مطمئن به حذف هستيد ؟", ".حذف انجام شد"}, SayingYes(Sub() F.TlbDel.PerformClick()))
