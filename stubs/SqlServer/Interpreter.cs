@@ -1182,7 +1182,8 @@ class Engine
         }
         var q = tr.Query(t, a, b);
         string sql = q.Sql;
-        if (first.IsOp("(")) sql = "SELECT * FROM " + sql; // (SELECT ...) ORDER BY ...: SQLite takes no query in parentheses at the top
+        // (SELECT ...) ORDER BY ..., (SELECT ...) UNION ALL (SELECT ...): SQLite takes no query in parentheses at the top or in a compound
+        if (first.IsOp("(")) sql = "SELECT * FROM " + System.Text.RegularExpressions.Regex.Replace(sql, @"\b(UNION ALL|UNION|EXCEPT|INTERSECT) \(", "$1 SELECT * FROM (", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
         if (first.Is("INSERT") && !t[a + 1].Is("INTO")) sql = "INSERT INTO" + sql[6..];
         if (first.Is("DELETE") && !t[a + 1].Is("FROM")) sql = "DELETE FROM" + sql[6..];
         if (q.Into != null)
