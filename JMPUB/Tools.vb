@@ -77,7 +77,8 @@ Public Module Tools
 
 #Region "Keys"
     Private Sub NextControl(ByVal Forward As Boolean)
-        Dim F As Form = Form.ActiveForm
+        ' Mono takes the active form from the window manager; without one it is the form that holds the focus.
+        Dim F As Form = If(Form.ActiveForm, Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(X) X.ContainsFocus))
         If F Is Nothing Then Exit Sub
         If F.ActiveMdiChild IsNot Nothing Then F = F.ActiveMdiChild
         Dim C As Control = F.ActiveControl

@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand.
+' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand, a source typed.
 Public Class RPJobs3Tests
     Private Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
@@ -112,6 +112,35 @@ Public Class RPJobs3Tests
             Assert.Empty(Dialogs.Answering(Sub() F.CmdRet.PerformClick()))
             Assert.Equal("650000:در جريان وصول", Lines0(CType(F.Grid.DataSource, DataTable).Select("CheqNo = 980201").CopyToDataTable(), "Price", "StatusName"))
         End Sub)
+    End Sub
+
+    ' A source of receipts as a user enters it: its code, its description (typed: the box is open), its account from the help search; then,
+    ' with the source saved, a changed description makes it savable again (the typing enables the save button) and is saved.
+    <Fact>
+    Public Sub SourceIsTypedWithItsAccountFromTheSearchAndItsDescriptionChanged()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9811")
+        FromRibbon("معرفي منابع", Sub(G)
+            Dim F = CType(G, RP.frmSUse)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.RPID.Text = "9811"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F, "RPID_KeyDown", F.RPID, New KeyEventArgs(Keys.Return))))
+            Assert.True(F.RPDsc.Enabled)
+            F.RPDsc.Text = "فروش نقدي شعبه"
+            Assert.Empty(Dialogs.Answering(Of frmDescSearch)(Sub() F.cmdHelp.PerformClick(),
+                Sub(S)
+                    S.Description.Text = "فروش كالا"
+                    S.Command1.PerformClick()
+                    S.cmdOk.PerformClick()
+                End Sub))
+            Assert.Equal("61101", F.AstCode.Text)
+            Assert.Empty(Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+            Assert.False(F.cmdSave.Enabled)
+            Members.Invoke(F.RPDsc, "OnKeyPress", New KeyPressEventArgs("ي"c))
+            F.RPDsc.Text = "فروش نقدي شعبه يك"
+            Assert.Empty(Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("1 فروش نقدي شعبه يك 61101", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9811").Rows(0).ItemArray))
     End Sub
 
     Private Shared Function Lines0(ByVal T As DataTable, ParamArray Cols() As String) As String

@@ -184,7 +184,6 @@ Namespace RP
         'RPDsc
         '
         Me.RPDsc.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.RPDsc.Enabled = False
         Me.RPDsc.Location = New System.Drawing.Point(8, 21)
         Me.RPDsc.Name = "RPDsc"
         Me.RPDsc.Size = New System.Drawing.Size(249, 22)

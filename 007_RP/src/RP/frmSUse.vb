@@ -309,11 +309,11 @@ Friend Class frmSUse
         RearangeStatusRibbon(Buyer_Company)
     End Sub
 
-    Private Sub RPDsc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub RPDsc_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RPDsc.Enter
         RPDsc.SelectAll()
     End Sub
 
-    Private Sub RPDsc_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub RPDsc_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles RPDsc.KeyPress
 
         Dim KeyAscii As Short = AscW(eventArgs.KeyChar)
         cmdSave.Enabled = True
