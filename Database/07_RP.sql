@@ -304,7 +304,8 @@ SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail,
 FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
 UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
--- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque.
+-- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque. The received cheque is device 2
+-- (the references, frmDevRef, list device 2; the invoices' credit days, frmFactCreditDays, take device 2 in status 3 as bounced).
 -- Each is booked on its account (cheques received, cheques payable, the cash box for cash); the ribbon opens cash as DevType 0.
 -- A paid cheque names its bank (Detail2, the detail accounts of the bank class type 26) and goes to the bank reconciliation (BankFlag).
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 112, N'اسناد دريافتني', 11, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 112)
@@ -314,17 +315,17 @@ INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 3, N'بدهي ها', 1
 INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 32, N'بدهي هاي جاري', 3 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 32)
 INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 321, N'اسناد پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 321)
 INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32101, N'اسناد پرداختني', 321, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32101)
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (1, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
-INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, Detail2Name, BankFlag, DocOpCode, no1Desc, dateName) VALUES (2, N'چك پرداختي', 1, 2, 32101, 26, N'بانك', 1, 402, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode, no1Desc, dateName) VALUES (2, N'چك دريافتي', 1, 1, 11201, 2, 401, N'شماره چك', N'تاريخ سررسيد')
+INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, Detail2Name, BankFlag, DocOpCode, no1Desc, dateName) VALUES (1, N'چك پرداختي', 1, 2, 32101, 26, N'بانك', 1, 402, N'شماره چك', N'تاريخ سررسيد')
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (3, N'دريافت نقدي', 0, 1, 11101, 2, 403)
 INSERT INTO R_Device (DevID, DevName, DevType, RPCode, AstCode, Detail2Type, DocOpCode) VALUES (4, N'پرداخت نقدي', 0, 2, 11101, 2, 404)
 GO
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'در جريان وصول', 1, 401)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'در جريان وصول', 1, 401)
 -- A later status is booked on its own account: a cheque collected or paid goes to the bank, a bounced one back to the customer.
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 2, N'وصول شده', 0, 401, 11102)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 3, N'برگشتي', 0, 401, 11301)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (2, 1, N'صادر شده', 1, 402)
-INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 2, N'پاس شده', 0, 402, 11102)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 2, N'وصول شده', 0, 401, 11102)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (2, 3, N'برگشتي', 0, 401, 11301)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (1, 1, N'صادر شده', 1, 402)
+INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode, AstCode) VALUES (1, 2, N'پاس شده', 0, 402, 11102)
 -- Cash has one status; frmRecPay_new takes a non-cheque device's DocOpCode from it.
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (3, 1, N'دريافت شده', 1, 403)
 INSERT INTO R_StatusType (DevID, StatusCode, StatusName, initFlag, DocOpCode) VALUES (4, 1, N'پرداخت شده', 1, 404)
@@ -351,9 +352,9 @@ AS
 SELECT S.DevID, S.StatusCode, S.StatusName FROM R_StatusType S
 WHERE EXISTS (SELECT 1 FROM R_StatusChange C WHERE C.DevID = S.DevID AND C.FStatus = S.StatusCode)
 GO
-INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
-INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (1, 1, 3, N'مشتري')
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (2, 1, 3, N'مشتري')
+INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)
 GO
 -- Instruments of a bank as the bank reconciliation (frmBankDif) lists them; BankDif as the number its grid compares with 0, BankDate the date the bank cleared it.
 CREATE VIEW RecPayHV
@@ -478,4 +479,75 @@ CREATE FUNCTION dbo.fnSplitStringToStringDataTable (@List nvarchar(max), @Delimi
 RETURNS TABLE
 AS
 RETURN (SELECT Part FROM dbo.fnSplitString(@List, @Delimiter))
+GO
+-- Branch commission (frmCalcporsant): the monthly sheet of a branch (InvCode), one row per line of the screen (Row 1-21; Margin is a
+-- line's amount, MarginPer the totals: row 21 the amount payable), with the lists its amounts were picked from and the manager (DetailCode).
+CREATE TABLE A_BranchPoorsant (
+    FinancYear nvarchar(4) NOT NULL,
+    Month int NOT NULL,
+    InvCode int NOT NULL,
+    Row int NOT NULL,
+    [Desc] nvarchar(500) NULL,
+    PriceSale_S float NULL,
+    PriceSale_B float NULL,
+    Margin float NULL,
+    MarginPer float NULL,
+    Cheqs nvarchar(4000) NULL,
+    PCodes nvarchar(4000) NULL,
+    Costs nvarchar(4000) NULL,
+    Facts nvarchar(4000) NULL,
+    Docs nvarchar(4000) NULL,
+    DetailCode int NULL,
+    TempDocNo int NULL,
+    idAutoDoc int NULL,
+    PRIMARY KEY (FinancYear, Month, InvCode, Row)
+)
+GO
+-- Every cheque (DevType 1) with its last status change up to @Date, its branch (the branch's detail code, as the voucher keeps it) and id.
+CREATE FUNCTION dbo.rcp_grPayCheqItemsLastStatus (@Date int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT R.idRP, R.FinancYear, R.DevID, R.RPCode, R.ReceiveNo, R.CheqNo, R.strCheqDate AS StrCheqDate, R.cheqDate AS CheqDate, R.Price, R.Branch, R.DetailCode2,
+       S.StatusCode, T.StatusName, S.StatusDate, S.StrStatusDate
+FROM RecPay R
+JOIN R_Device D ON D.DevID = R.DevID AND D.DevType = 1
+JOIN R_RPStatus S ON S.idStatus = (SELECT TOP 1 S2.idStatus FROM R_RPStatus S2 WHERE S2.idRP = R.idRP AND ISNULL(S2.StatusDate, 0) <= @Date ORDER BY S2.StatusDate DESC, S2.idStatus DESC)
+LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode
+)
+GO
+-- The commission is booked on its expense account against the amount payable to the branch's manager.
+INSERT INTO A_AccGroup (GrpCode, GrpDesc, GrpType) SELECT 8, N'هزينه ها', 2 WHERE NOT EXISTS (SELECT 1 FROM A_AccGroup WHERE GrpCode = 8)
+INSERT INTO A_AccSubGroup (SubGrpCode, SubGrpDesc, GrpCode) SELECT 81, N'هزينه هاي عملياتي', 8 WHERE NOT EXISTS (SELECT 1 FROM A_AccSubGroup WHERE SubGrpCode = 81)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 811, N'هزينه هاي فروش', 81, 0 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 811)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 81101, N'هزينه پورسانت شعب', 811, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 81101)
+INSERT INTO A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) SELECT 322, N'حسابهاي پرداختني', 32, 1 WHERE NOT EXISTS (SELECT 1 FROM A_TotalAccIdent WHERE TotalAccCode = 322)
+INSERT INTO A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) SELECT 32201, N'پورسانت پرداختني شعب', 322, 1 WHERE NOT EXISTS (SELECT 1 FROM A_AstAccIdent WHERE AstAccCode = 32201)
+GO
+-- The voucher of a saved commission sheet (frmCalcporsant): the amount payable (row 21) debited on the commission expense on the branch's
+-- cost centre and credited to the manager (the sheet's DetailCode), a negative amount the other way round, dated the month's last day, on
+-- the next temporary number; @AutoFlag 0 leaves it editable. The sheet keeps the voucher; an amount of 0 is refused.
+CREATE PROCEDURE A_spBranchPoorsant @FinancYear nvarchar(4), @Month int, @InvCode int, @SysCode smallint, @UserCode int, @AutoFlag smallint
+AS
+DECLARE @Pay decimal(18,0), @Detail int, @Branch int, @No int, @Date int, @Desc nvarchar(500), @idAutoDoc int
+SELECT @Pay = ROUND(ISNULL(MarginPer, 0), 0), @Detail = DetailCode FROM A_BranchPoorsant WHERE FinancYear = @FinancYear AND Month = @Month AND InvCode = @InvCode AND Row = 21
+IF ISNULL(@Pay, 0) = 0
+BEGIN
+    RAISERROR (N'مبلغ قابل پرداخت صفر است', 16, 1)
+    RETURN
+END
+SELECT @Branch = DetailCode, @Desc = N'پورسانت ' + InvName + N' ماه ' + CAST(@Month AS nvarchar(2)) + N' سال ' + @FinancYear FROM Inventory WHERE InvCode = @InvCode
+SET @Date = dbo.DtoN(@FinancYear + CASE WHEN @Month < 10 THEN N'/0' ELSE N'/' END + CAST(@Month AS nvarchar(2)) + CASE WHEN @Month < 7 THEN N'/31' WHEN @Month < 12 THEN N'/30' ELSE N'/29' END)
+SELECT @No = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+VALUES (@FinancYear, @No, @Desc, @Date, dbo.NtoD(@Date), @AutoFlag, @SysCode, @UserCode)
+INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, @SysCode, @FinancYear, @No)
+SET @idAutoDoc = SCOPE_IDENTITY()
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, TotalAccCode, AstAccCode, NULLIF(@Branch, 0), @Desc, CASE WHEN @Pay > 0 THEN @Pay ELSE 0 END, CASE WHEN @Pay < 0 THEN -@Pay ELSE 0 END
+FROM A_AstAccIdent WHERE AstAccCode = 81101
+INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
+SELECT @FinancYear, @No, @idAutoDoc, TotalAccCode, AstAccCode, NULLIF(@Detail, 0), NULLIF(@Branch, 0), @Desc, CASE WHEN @Pay < 0 THEN -@Pay ELSE 0 END, CASE WHEN @Pay > 0 THEN @Pay ELSE 0 END
+FROM A_AstAccIdent WHERE AstAccCode = 32201
+UPDATE A_BranchPoorsant SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE FinancYear = @FinancYear AND Month = @Month AND InvCode = @InvCode
 GO
