@@ -230,3 +230,13 @@ CREATE TABLE vocMessage (
     ownerID int NOT NULL, SystemID int NULL, msgDesc nvarchar(max) NULL, MsgType int NULL, MsgDate datetime NOT NULL DEFAULT GETDATE()
 )
 GO
+-- A permit type (BaseType row) copied to another database of the suite (frmMTransfer: destination database, type); the copy there is replaced.
+CREATE PROCEDURE dbo.G_BaseTransfer @DBName nvarchar(128), @TypeNo smallint
+AS
+BEGIN
+    DECLARE @sql nvarchar(4000)
+    SET @sql = N'DELETE FROM ' + QUOTENAME(@DBName) + N'.dbo.BaseType WHERE TypeNo = ' + CAST(@TypeNo AS nvarchar(10)) +
+               N' INSERT INTO ' + QUOTENAME(@DBName) + N'.dbo.BaseType SELECT * FROM dbo.BaseType WHERE TypeNo = ' + CAST(@TypeNo AS nvarchar(10))
+    EXEC (@sql)
+END
+GO

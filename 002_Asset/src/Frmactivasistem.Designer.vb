@@ -92,7 +92,7 @@ Partial Class Frmactivasistem
         '
         'Cmdsave
         '
-        Me.Cmdsave.ContextImageOptions.Image = Global.Asset.My.Resources.Resources.ADD.ToBitmap()
+        Me.Cmdsave.ContextImageOptions.Image = Global.Asset.My.Resources.Resources.ADD?.ToBitmap()
         Me.Cmdsave.Location = New System.Drawing.Point(313, 169)
         Me.Cmdsave.Name = "Cmdsave"
         Me.Cmdsave.Size = New System.Drawing.Size(118, 32)
@@ -101,7 +101,7 @@ Partial Class Frmactivasistem
         '
         'Cmdcanel
         '
-        Me.Cmdcanel.ContextImageOptions.Image = Global.Asset.My.Resources.Resources.exit1.ToBitmap()
+        Me.Cmdcanel.ContextImageOptions.Image = Global.Asset.My.Resources.Resources.exit1?.ToBitmap()
         Me.Cmdcanel.Location = New System.Drawing.Point(162, 169)
         Me.Cmdcanel.Name = "Cmdcanel"
         Me.Cmdcanel.Size = New System.Drawing.Size(142, 32)

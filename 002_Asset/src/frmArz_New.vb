@@ -103,14 +103,14 @@ ExitSub:
             If fglist.TextMatrix(i, clControl) = "D" Or fglist.TextMatrix(i, clControl) = "" Or fglist.TextMatrix(i, clControl) = "TMP" Or fglist.RowHidden(i) = True Then GoTo Line_Nex
             If Trim(fglist.TextMatrix(i, clBackup_Code)) <> "" Then
                 ' فيلدها را اصلاح نمودن 
-                SQL = "Update A_Arz Set  AName = '" & Replace(fglist.TextMatrix(i, clAName), "'", "''") & "',APrice=" & SqlNumber(fglist.TextMatrix(i, clAPrice)) & ",LatinAName='" & Replace(fglist.TextMatrix(i, clLatinAName), "'", "''") & "',changeDate ='" & Replace(fglist.TextMatrix(i, clChangeDate), "'", "''") & "',BaseFlag= " & IIf(fglist.TextMatrix(i, clBaseFlag) = "-1", "1", "0")
+                SQL = "Update A_Arz Set  AName = '" & Replace(fglist.TextMatrix(i, clAName), "'", "''") & "',APrice=" & SqlNumber(fglist.TextMatrix(i, clAPrice)) & ",LatinAName='" & Replace(fglist.TextMatrix(i, clLatinAName), "'", "''") & "',changeDate ='" & Replace(fglist.TextMatrix(i, clChangeDate), "'", "''") & "',BaseFlag= " & IIf(j = i, "1", "0")
                 SQL = SQL & ", BaseRate=" & SqlNumber(fglist.TextMatrix(i, clBaseRate)) & " Where ACode=" & SqlNumber(fglist.TextMatrix(i, clACode))
             Else
                 ' مقادير جديد ميخواهند اضافه شوند
                 SQL = "Insert Into A_Arz(ACode,AName,APrice,LatinAName,changeDate,BaseFlag,BaseRate) "
                 SQL = SQL & " Values(" & SqlNumber(fglist.TextMatrix(i, clACode)) & ",'" & Replace(fglist.TextMatrix(i, clAName), "'", "''") & "',"
                 SQL = SQL & SqlNumber(fglist.TextMatrix(i, clAPrice)) & ",'" & Replace(fglist.TextMatrix(i, clLatinAName), "'", "''") & "','" & Replace(fglist.TextMatrix(i, clChangeDate), "'", "''") & "',"
-                SQL = SQL & IIf(fglist.TextMatrix(i, clBaseFlag) = "-1", "1,", "0,")
+                SQL = SQL & IIf(j = i, "1,", "0,")
                 SQL = SQL & SqlNumber(fglist.TextMatrix(i, clBaseRate)) & ")"
             End If
             If SQLLib.ExecuteX(SQL, False, 200, False, True, 0, mycomm) < 0 Then GoTo ExitSub
@@ -156,8 +156,8 @@ ExitSub:
                 fglist.TextMatrix(.Rows - 1, clControl) = "TMP"
             End If
 
-            If eventArgs.Col = clBaseFlag And .TextMatrix(eventArgs.Row, clBaseFlag) = "-1" Then .TextMatrix(eventArgs.Row, clBaseRate) = "1"
-            If eventArgs.Col = clBaseFlag And .TextMatrix(eventArgs.Row, clBaseFlag) = "-1" Then
+            If eventArgs.Col = clBaseFlag And .TextMatrix(eventArgs.Row, clBaseFlag) = "True" Then .TextMatrix(eventArgs.Row, clBaseRate) = "1"
+            If eventArgs.Col = clBaseFlag And .TextMatrix(eventArgs.Row, clBaseFlag) = "True" Then
                 For i = 1 To .Rows - 1
                     If (.TextMatrix(i, clBaseFlag) = "True" Or .TextMatrix(i, clBaseFlag) = "-1") And i <> eventArgs.Row Then
                         .TextMatrix(i, clBaseFlag) = "0"

@@ -6,6 +6,11 @@ Imports JMPUB.SQLLib
 Friend Class frmMTransfer
 	Inherits DevExpress.XtraEditors.XtraForm
 	
+	Private Sub frmMTransfer_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+		DataCombo1.DataSource = SelectX("Select TypeNo, TypeDsc From BaseType Order By TypeNo")
+		DataCombo1.SelectedIndex = -1
+	End Sub
+
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 		Me.Close()
     End Sub
