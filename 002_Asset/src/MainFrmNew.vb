@@ -37,9 +37,8 @@ Public Class MainFrmnew
             If MsgBox("آياميخواهيدازبرنامه خارج شويد؟", MsgBoxStyle.YesNo, "خروج ازبرنامه") = MsgBoxResult.Yes Then
                 SQLLib.CloseX()
 
-                ' Requires frmPassWord to still be open, because OpenForms returns Nothing for a
-                ' name it cannot find.
-                Application.OpenForms("frmPassWord").Close()
+                ' The login form stands behind this window in the asset program of its own; the suite has none (FormClosed then ends the program).
+                Application.OpenForms("frmPassWord")?.Close()
             Else
                 ' Cancelling the close keeps the main window and the connection open.
                 e.Cancel = True
@@ -47,7 +46,7 @@ Public Class MainFrmnew
         Else
             SQLLib.CloseX()
 
-            Application.OpenForms("frmPassWord").Close()
+            Application.OpenForms("frmPassWord")?.Close()
 
         End If
     End Sub
