@@ -65,5 +65,6 @@ Partial Friend Class frmBarCodeGoodList
     End Function
 
     Private Sub cmdRefresh_Click(sender As Object, e As EventArgs) Handles cmdRefresh.Click
+        fillGoods(chkProvider.Properties.DataSource)
     End Sub
 End Class

@@ -408,6 +408,8 @@ errHandler:
             MsgBox("بخش نامه فوق موجود نیست")
         Else
             HeaderSource.CurrencyManager.Position = HeaderSource.Find("PId", txtPId.Text)
+            ' Load emptied the dates; the circular already current raises no CurrentChanged to fill them again.
+            HeaderSource_CurrentChanged(HeaderSource, EventArgs.Empty)
             Recovery_Form(CInt(HeaderSource.Current("PId")))
         End If
 

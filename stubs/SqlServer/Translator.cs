@@ -76,7 +76,10 @@ static class Lexer
             else
             {
                 string two = i + 1 < n ? s.Substring(i, 2) : "";
+                int sp = i + 1; while (c is '<' or '>' or '!' && sp < n && s[sp] is ' ' or '\t') sp++;
                 if (two is "<=" or ">=" or "<>" or "!=" or "!<" or "!>" or "+=" or "-=" or "*=" or "/=") { t.V = two; i += 2; }
+                // SQL Server also takes a comparison written with spaces inside it ("> =").
+                else if (sp > i + 1 && sp < n && (s[sp] == '=' || c == '<' && s[sp] == '>')) { t.V = $"{c}{s[sp]}"; i = sp + 1; }
                 else { t.V = c.ToString(); i++; }
                 t.K = K.Op;
             }

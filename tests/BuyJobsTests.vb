@@ -1,0 +1,61 @@
+Imports JMPUB
+Imports Xunit
+
+' 008_Buy ("خريد"), further jobs: the active price circulars and the goods' barcode list.
+Public Class BuyJobsTests
+    Public Sub New()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From GoodPicture Where GoodCode In (N'9801', N'9802') Delete From Good Where GoodCode In (N'9801', N'9802') Delete From GoodGroup Where GID = 98" &
+                                   " Insert Into GoodGroup (GID, GCode, GName, Capacity) Values (98, N'98', N'تامين كننده آزمون', 1)" &
+                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9801', N'كالاي بخشنامه الف', N'عدد', 1, 98)" &
+                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9802', N'كالاي بخشنامه ب', N'عدد', 1, 98)")
+               End Sub)
+    End Sub
+
+    ' A price circular made on the active circulars' screen with two goods of the checked supplier and their three prices; an empty end date refused.
+    ' Loaded again by its number it lists the goods; a price changed and saved again is updated in place.
+    <Fact>
+    Public Sub PriceCircularIsSavedLoadedByItsNumberAndChanged()
+        AssetJobsTests.Screen("خريد", "نمایش بخشنامه های قیمت فعال", Sub(F)
+            Dim C = CType(F, Buy.frmCircularPrice)
+            C.ToolStripNew.PerformClick()
+            For Each R In {0, 1}
+                C.FlexGood.Row = Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Single(Function(X) CStr(C.FlexGood(X, 0)) = "980" & (R + 1))
+                Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                For Each Col In {3, 4, 5}
+                    BuyConfigJobsTests.Typed(C.FlexDetail, R + 1, Col, CStr((R + 1) * 1000 + Col))
+                Next
+            Next
+            C.mskTodate.Text = ""
+            Assert.Equal({"تاریخ  پایان اشتباه است"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            C.mskTodate.Text = "1405/12/29"
+            Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            Dim PId = CStr(TestDb.Scalar("Select Max(PId) From GoodPriceTypeH"))
+            Assert.Equal("9801 1003 1004 1005 | 9802 2003 2004 2005", BuyConfigJobsTests.Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceType Where PId = " & PId & " Order By GoodCode"))
+            C.TlbLoad.PerformClick()
+            Assert.Equal(1, C.FlexDetail.Rows)
+            C.txtPId.Text = PId
+            Assert.Empty(AssetJobsTests.Shown(Sub() Members.Invoke(C.txtPId, "OnLostFocus", EventArgs.Empty)))
+            Assert.Equal({"9801 كالاي بخشنامه الف 1003", "9802 كالاي بخشنامه ب 2003"}, Enumerable.Range(1, C.FlexDetail.Rows - 1).Select(Function(R) C.FlexDetail.get_TextMatrix(R, 1) & " " & C.FlexDetail.get_TextMatrix(R, 2) & " " & C.FlexDetail.get_TextMatrix(R, 3)).ToArray)
+            Assert.Equal("1405/12/29", C.mskTodate.Text)
+            BuyConfigJobsTests.Typed(C.FlexDetail, 2, 4, "2500")
+            Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            Assert.Equal("9801 1003 1004 1005 | 9802 2003 2500 2005", BuyConfigJobsTests.Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceType Where PId = " & PId & " Order By GoodCode"))
+            Assert.Equal(PId, CStr(TestDb.Scalar("Select Max(PId) From GoodPriceTypeH")))
+        End Sub)
+    End Sub
+
+    ' The barcode list of the checked supplier's goods that have a picture (the picture entered on the goods screen): read on refresh.
+    <Fact>
+    Public Sub BarcodeListShowsTheSuppliersGoodsWithPictures()
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodPicture (GoodCode, Pictures) Values (N'9801', 0x89504E47)"))
+        AssetJobsTests.Screen("خريد", "فهرست باركد كالا", Sub(F)
+            Dim Sup = AssetJobsTests.Box(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "chkProvider")
+            Sup.EditValue = "98"
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdRefresh")))
+            Dim G = CType(AssetJobsTests.Box(Of DevExpress.XtraGrid.GridControl)(F, "MGrid").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+            Assert.Equal({"9801 كالاي بخشنامه الف عدد"}, Enumerable.Range(0, G.RowCount).Select(Function(R) G.GetRowCellValue(R, "GoodCode") & " " & G.GetRowCellValue(R, "GoodName") & " " & G.GetRowCellValue(R, "CountUnit")).ToArray)
+        End Sub)
+    End Sub
+End Class
