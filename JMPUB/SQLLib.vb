@@ -273,7 +273,8 @@ Public Module SQLLib
         If String.IsNullOrEmpty(Driver) Then Driver = "SQLite3"
         Dim Dt As New DataTable
         Try
-            Using Cn As New OdbcConnection("Driver={" & Driver & "};Database=" & DSKpath)
+            ' The callers give a Windows path ("...\Config.mdb"); the ODBC driver opens it as a file of this machine.
+            Using Cn As New OdbcConnection("Driver={" & Driver & "};Database=" & DSKpath.Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Call New OdbcDataAdapter("Select ConType, ConValue From ConnectionInfo", Cn).Fill(Dt)
             End Using
         Catch Ex As Exception

@@ -76,4 +76,39 @@ Public Class AssetJobs3Tests
             Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "Cmdsave")))
         End Sub)
     End Sub
+    ' A SQL login made on the visitor login screen (opened with the program's own SQL login): a confirmation that differs is refused;
+    ' the login made then connects with its password and is refused with another.
+    <Fact>
+    Public Sub SqlLoginIsCreatedAndConnectsWithItsPassword()
+        Dim Boxes As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "اموال").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "تعریف کاربری ویزیتور")
+                       Boxes = AssetJobsTests.Shown(Sub() Btn.PerformClick(), Sub(D)
+                           AssetJobsTests.Box(Of Control)(D, "txtUserId").Text = "visitor21"
+                           AssetJobsTests.Box(Of Control)(D, "PassWrd").Text = "Vis21pw"
+                           AssetJobsTests.Box(Of Control)(D, "ConPassWrd").Text = "Vis21"
+                           AssetJobsTests.Click(D, "cmdOk")
+                           AssetJobsTests.Box(Of Control)(D, "ConPassWrd").Text = "Vis21pw"
+                           AssetJobsTests.Click(D, "cmdOk")
+                           D.Close()
+                       End Sub)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal({"رمزینه با تایید رمزینه یکی نیست  اصلاح و دوباره سعی کنید", " کاربری ایجاد گردیداز برنامه خارج وبا کاربری جدید وارد شوید"}, Boxes)
+        Dim Server = "Data Source=127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT") & ";Initial Catalog=misdb;User ID=visitor21;Pooling=false;Password="
+        Using Cn As New SqlClient.SqlConnection(Server & "Vis21pw")
+            Cn.Open()
+        End Using
+        Assert.Throws(Of SqlClient.SqlException)(Sub()
+                                                     Using Cn As New SqlClient.SqlConnection(Server & "Vis21")
+                                                         Cn.Open()
+                                                     End Using
+                                                 End Sub)
+    End Sub
 End Class

@@ -282,6 +282,7 @@ Public Class frmMain
 15|انتقال مجوز|Asset|Asset.frmMTransfer|
 15|ارسال پيام|Asset|Asset.frmVOCSendMsg|
 15|AKTIVASI SISTEM|Asset|Asset.Frmactivasistem|
+15|تعریف کاربری ویزیتور|Asset|Asset.frmLoginCreate|!outcall(jmreports,Pub1.SisRepPassword)
 16|مديريت فروش|ZenriRia|ZenriRia.FrmSalesManager|
 16|مدیریت فاکتورهای فروش|ZenriRia|ZenriRia.DistributionSystem.Sales.FrmFactHeader|
 16|مدیریت فاکتورهای برگشتی|ZenriRia|ZenriRia.DistributionSystem.Sales.FrmFactReturnHeader|

@@ -55,6 +55,18 @@ class Engine
 
     static string FileOf(string db) => Path.Combine(Program.DataDir, db.ToLowerInvariant() + ".db");
 
+    // A login that CREATE LOGIN made is refused with another password; other users log in as before.
+    public static bool LoginRefused(string user, string password)
+    {
+        if (!File.Exists(FileOf("master"))) return false;
+        using var c = new SqliteConnection($"Data Source={FileOf("master")};Mode=ReadOnly;Pooling=False");
+        c.Open();
+        using var k = c.CreateCommand();
+        k.CommandText = "SELECT password FROM __logins WHERE name = @n COLLATE NOCASE";
+        k.Parameters.AddWithValue("@n", user);
+        try { return k.ExecuteScalar() is string p && p != password; } catch (SqliteException) { return false; }
+    }
+
     void Open(string db)
     {
         cn?.Dispose();
@@ -72,6 +84,7 @@ class Engine
             Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
             Exec("CREATE TABLE IF NOT EXISTS __objdates (name TEXT PRIMARY KEY COLLATE NOCASE, created TEXT, modified TEXT, definition TEXT)");
             Exec("CREATE TABLE IF NOT EXISTS __params (routine TEXT COLLATE NOCASE, name TEXT, ord INTEGER, type TEXT, output INTEGER)");
+            if (db.Equals("master", StringComparison.OrdinalIgnoreCase)) Exec("CREATE TABLE IF NOT EXISTS __logins (name TEXT PRIMARY KEY COLLATE NOCASE, password TEXT)");
             SysViews();
             foreach (var other in Directory.GetFiles(Program.DataDir, "*.db").Select(Path.GetFileNameWithoutExtension).Where(n => !n.Equals(db, StringComparison.OrdinalIgnoreCase)).Take(8))
                 AttachDb(other);
@@ -131,7 +144,8 @@ class Engine
         Exec($"CREATE TEMP VIEW IF NOT EXISTS \"information_schema_columns\" AS {cols}");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_tables\" AS SELECT 'db' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE xtype WHEN 'V' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM sysobjects WHERE xtype IN ('U','V')");
         foreach (var v in new[] { "syslogins", "sysusers", "sys_syslogins", "sys_sysusers", "sys_server_principals", "sys_database_principals", "sys_sql_logins" })
-            Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type");
+            Exec($"CREATE TEMP VIEW IF NOT EXISTS \"{v}\" AS SELECT tsql_user() AS name, tsql_user() AS loginname, 1 AS principal_id, 1 AS uid, 'S' AS type" +
+                 (DbName.Equals("master", StringComparison.OrdinalIgnoreCase) && !v.Contains("users") && !v.Contains("database") ? " UNION ALL SELECT name, name, 1 + rowid, 1 + rowid, 'S' FROM main.__logins WHERE name <> tsql_user() COLLATE NOCASE" : ""));
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"tempdb_sysobjects\" AS SELECT name, 'U' AS xtype, 'U' AS type, rowid AS id, rowid AS object_id FROM sqlite_temp_master WHERE type = 'table'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_sql_modules\" AS SELECT o.id AS object_id, d.definition AS definition FROM sysobjects o JOIN main.__objdates d ON d.name = o.name WHERE o.xtype IN ('V','P','FN','IF','TF','TR')");
@@ -1084,6 +1098,16 @@ class Engine
             return;
         }
         if (first.Is("ALTER") && t[a + 1].Is("DATABASE")) return;
+        // A SQL login is kept in master with its password (the TDS login checks it); users, roles and schemas are not kept.
+        if ((first.Is("CREATE") || first.Is("DROP")) && t[a + 1].Is("LOGIN"))
+        {
+            string login = Translator.NameText(t[a + 2]), m = AttachDb("master") ?? "main";
+            if (first.Is("DROP")) { Scalar($"DELETE FROM {m}.__logins WHERE name = @n", ("@n", login)); return; }
+            if (Scalar($"SELECT 1 FROM {m}.__logins WHERE name = @n", ("@n", login)) != null) throw new SqlError(15025, $"The server principal '{login}' already exists.");
+            int pw = a + 3; while (pw < b && !t[pw].Is("PASSWORD")) pw++;
+            Scalar($"INSERT INTO {m}.__logins (name, password) VALUES (@n, @p)", ("@n", login), ("@p", pw + 2 < b ? t[pw + 2].V : ""));
+            return;
+        }
         if ((first.Is("CREATE") || first.Is("ALTER") || first.Is("DROP")) && (t[a + 1].Is("LOGIN") || t[a + 1].Is("USER") || t[a + 1].Is("ROLE") || t[a + 1].Is("SCHEMA"))) return;
         if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
         {

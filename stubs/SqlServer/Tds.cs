@@ -349,6 +349,14 @@ class TdsSession
         string Field(int at) { int o = BitConverter.ToUInt16(d, at), n = BitConverter.ToUInt16(d, at + 2); return Encoding.Unicode.GetString(d, o, n * 2); }
         string user = Field(40), db = Field(68);
         if (db == "") db = "master";
+        // LOGIN7 sends the password with each byte's halves swapped and XORed with 0xA5.
+        var pw = new byte[BitConverter.ToUInt16(d, 46) * 2];
+        for (int k = 0; k < pw.Length; k++) { int x = d[BitConverter.ToUInt16(d, 44) + k] ^ 0xA5; pw[k] = (byte)(((x << 4) | (x >> 4)) & 0xFF); }
+        if (Engine.LoginRefused(user, Encoding.Unicode.GetString(pw)))
+        {
+            w.Message(true, 18456, 1, 14, $"Login failed for user '{user}'.", "", 1);
+            w.Done(0xFD, 2, 0); return false;
+        }
         try { Eng = new Engine(db, user) { Cancelled = Attention }; }
         catch (Exception e)
         {
