@@ -134,7 +134,7 @@ Public Class ConfigJobsTests
     Public Sub SalaryVoucherAccountsAreSavedAndAMissingOneIsRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101)" &
+                   SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81102, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81102)" &
                                    " Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101)")
                End Sub)
         AssetJobsTests.Screen("پيكربندي", "حساب هاي بدهكار سند حقوق", Sub(F)
@@ -143,11 +143,11 @@ Public Class ConfigJobsTests
             Assert.Equal("اضافه كار", G.get_TextMatrix(R, 1))
             BuyConfigJobsTests.Typed(G, R, 2, "99999")
             Assert.Equal("", G.get_TextMatrix(R, 2))
-            BuyConfigJobsTests.Typed(G, R, 2, "81101")
+            BuyConfigJobsTests.Typed(G, R, 2, "81102")
             Assert.Equal("هزينه حقوق", G.get_TextMatrix(R, 3))
             Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
         End Sub)
-        Assert.Equal("81101 هزينه حقوق", BuyConfigJobsTests.Rows("Select Ast, DescR From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
+        Assert.Equal("81102 هزينه حقوق", BuyConfigJobsTests.Rows("Select Ast, DescR From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
         AssetJobsTests.Screen("پيكربندي", "سند حقوق- حساب بستانكار", Sub(F)
             Dim G = Grid(F, "fgList")
             For R = 2 To G.Rows - 1
@@ -267,10 +267,10 @@ Public Class ConfigJobsTests
     End Sub
     ' A received cheque (device 1) moved to "collected" on the given day, with its status-change voucher as the status change screen makes it.
     Private Shared Function Collected(ByVal No As Integer, ByVal Day As String) As Integer
-        SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, lastStatus) Values (N'1405', 1, " & No & ", 1, 20100, N'1405/01/11', 500, " & No & ", 2)" &
-                        " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, " & No & ", 1, 20100, N'1405/01/11' From RecPay Where DevID = 1 And ReceiveNo = " & No &
-                        " Insert Into R_RPStatusHeader (FinancYear, DevID, StatusCode, StatusSerial, UserCode) Values (N'1405', 1, 2, " & No & ", 1)" &
-                        " Insert Into R_RPStatus (idRP, idRPS, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, (Select idRPS From R_RPStatusHeader Where StatusSerial = " & No & "), N'1405', 1, " & No & ", 2, " & DateConvert.DtoN(Day) & ", N'" & Day & "' From RecPay Where DevID = 1 And ReceiveNo = " & No)
+        SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, lastStatus) Values (N'1405', 2, " & No & ", 1, 20100, N'1405/01/11', 500, " & No & ", 2)" &
+                        " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 2, " & No & ", 1, 20100, N'1405/01/11' From RecPay Where DevID = 2 And ReceiveNo = " & No &
+                        " Insert Into R_RPStatusHeader (FinancYear, DevID, StatusCode, StatusSerial, UserCode) Values (N'1405', 2, 2, " & No & ", 1)" &
+                        " Insert Into R_RPStatus (idRP, idRPS, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, (Select idRPS From R_RPStatusHeader Where StatusSerial = " & No & "), N'1405', 2, " & No & ", 2, " & DateConvert.DtoN(Day) & ", N'" & Day & "' From RecPay Where DevID = 2 And ReceiveNo = " & No)
         Dim Id = CInt(TestDb.Scalar("Select Max(idStatus) From R_RPStatus"))
         SQLLib.ExecuteX("R_spCreateAutoDoc_stChng @idStatus = " & Id & ", @OpCode = 401, @sysCode = 4, @AstAcc = 0, @DetailAcc2 = 0, @PArticl4 = '', @UserCode = 1")
         Return Id
@@ -285,7 +285,7 @@ Public Class ConfigJobsTests
                    TestDb.LoggedIn()
                    Inside = Collected(9951, "1405/03/10")
                    Outside = Collected(9952, "1405/09/10")
-                   SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11101 Where DevID = 1 And StatusCode = 2")
+                   SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11101 Where DevID = 2 And StatusCode = 2")
                End Sub)
         Dim Lines = Function(Id As Integer) BuyConfigJobsTests.Rows("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Where S.idStatus = " & Id & " Order By I.DebtPrice Desc")
         Dim Old = CInt(TestDb.Scalar("Select idAutoDoc From R_RPStatus Where idStatus = " & Inside))
@@ -297,13 +297,13 @@ Public Class ConfigJobsTests
             Assert.Equal({"تاریخ شروع بزرگتر می باشد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
             D1.Text = "1405/01/01"
             D2.Text = "1405/06/31"
-            AssetJobsTests.Box(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "CmbDeviceMulti").SetEditValue("1")
+            AssetJobsTests.Box(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "CmbDeviceMulti").SetEditValue("2")
             Assert.Equal("اتمام عملیات", AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")).Last)
         End Sub)
         Assert.Equal("11101 500 0 | 11201 0 500", Lines(Inside))
         Assert.Equal("11102 500 0 | 11201 0 500", Lines(Outside))
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_AccDocItems Where idAutoDoc = " & Old)))
-        Ui.Run(Sub() SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11102 Where DevID = 1 And StatusCode = 2"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11102 Where DevID = 2 And StatusCode = 2"))
     End Sub
     ' The suite settings: a flag ticked is written at once; the two logos picked from .bmp files (the box clicked, the file chosen) are saved
     ' and shown again when the screen opens (which a fresh database, with no logo, opens without an error).
