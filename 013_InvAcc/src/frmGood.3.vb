@@ -441,13 +441,13 @@ Partial Friend Class frmGood
         ' 113 is Keys.F2, matching the F2 hint shown when GrpCode is entered.
         If KeyCode = 113 Then
 
+            ' The tree reads WhichOpenForm when a group is picked, while its dialog is open.
+            WhichOpenForm = 1
             With New frmGrpGoodTree
                 .Command1.Visible = True
                 .Command2.Visible = True
                 .outcall(1, Me)
             End With
-
-            WhichOpenForm = 1
 
         End If
 

@@ -163,7 +163,7 @@ Friend Class frmGoodGrpEdit
                          IIf(Trim$(txtLogo.Text) = "", "NULL", ("'" & Replace(Trim$(txtLogo.Text), "'", "''")) & "'") & ")")
 
 
-                Dim objTreeForm As New frmGrpGoodTree()
+                Dim objTreeForm As frmGrpGoodTree = cNode_.TreeView.FindForm()
                 objTreeForm.Add_Tree(cNode_.Name)
 
             Case ST_Edit
@@ -178,10 +178,12 @@ Friend Class frmGoodGrpEdit
                 ' without reloading.
                 cNode_.Text = GName.Text & " " & GCode.Text
 
-                Dim objTreeForm As New frmGrpGoodTree()
+                Dim objTreeForm As frmGrpGoodTree = cNode_.TreeView.FindForm()
                 objTreeForm.TreeView1.Refresh()
         End Select
 
+        ' The code is saved: closing checks it no more (Mono validates every box on Close).
+        GCode.CausesValidation = False
         Me.Close()
 
     End Sub

@@ -85,8 +85,8 @@ Public Class frmGrpGoodTree
             While R.Read
                 Depth(R.Item("GId")) = Depth(Mid(ParentKey, 2)) + 1
                 TreeView1.SelectedNode = TreeView1.Nodes.Find(ParentKey, True)(0)
-                ' Top-level groups get depth 2, which selects image 2 in ImageList1.
-                TreeView1.SelectedNode.Nodes.Add("R" & R.Item("GId"), R.Item("GName") & " " & R.Item("GCode"), Depth(R.Item("GId")))
+                ' Top-level groups get depth 2, which selects image 2 in ImageList1; one already in the tree is skipped.
+                If TreeView1.SelectedNode.Nodes.IndexOfKey("R" & R.Item("GId")) < 0 Then TreeView1.SelectedNode.Nodes.Add("R" & R.Item("GId"), R.Item("GName") & " " & R.Item("GCode"), Depth(R.Item("GId")))
             End While
         Else
             R = SQLLib.UseX("GoodGroup", "PGId=" & Mid(ParentKey, 2), , " GCode ").CreateDataReader

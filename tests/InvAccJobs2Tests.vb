@@ -1,0 +1,97 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 013_InvAcc trees, stock reports, dashboards and report types as frmMain's ribbon opens them (issue 13, second round).
+Public Class InvAccJobs2Tests
+    ' Clicks a tree node with a mouse button, where the user clicks it.
+    Private Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode, ByVal B As MouseButtons)
+        Dim R = N.Bounds
+        Members.Invoke(T, "OnMouseDown", New MouseEventArgs(B, 1, R.X + R.Width \ 2, R.Y + R.Height \ 2, 0))
+    End Sub
+
+    ' Presses a button as a click does: focus moves to it first (the box left is validated), then it is clicked.
+    Private Shared Sub Pressed(ByVal B As Button)
+        B.Focus()
+        B.PerformClick()
+    End Sub
+
+    ' Runs Act on the dialog once it is up and activated (Xvfb without a window manager activates none, so its activation is raised here); a failure closes it.
+    Private Shared Sub WhenActive(ByVal F As Form, ByVal Act As Action, ByVal Failed As Action(Of Exception))
+        F.BeginInvoke(Sub()
+                          Try
+                              Members.Invoke(F, "OnActivated", EventArgs.Empty)
+                              Act()
+                          Catch Ex As Exception
+                              Failed(Ex)
+                              F.Close()
+                          End Try
+                      End Sub)
+    End Sub
+
+    Private Shared Function Texts(ByVal N As TreeNode) As String()
+        Return N.Nodes.Cast(Of TreeNode).Select(Function(C) C.Text).ToArray()
+    End Function
+
+    ' From the good's group box (F2) the groups tree: two groups added under its root (one first without a name), one renamed, shown in that tree each time; the renamed one is picked into the good.
+    <Fact>
+    Public Sub GoodsGroupsAddedAndRenamedInTheTreeAreShownThereAndOneIsPickedIntoTheGood()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodGroup Where GCode In (N'931', N'932')")
+        Dim Edits As New Queue(Of Action(Of frmGoodGrpEdit))
+        Edits.Enqueue(Sub(E)
+                          E.GCode.Text = "931"
+                          Pressed(E.cmdOk)
+                          E.GName.Text = "ابزار"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        Edits.Enqueue(Sub(E)
+                          E.GCode.Text = "932"
+                          E.GName.Text = "قطعات"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        Edits.Enqueue(Sub(E)
+                          Assert.Equal("قطعات", E.GName.Text)
+                          E.GName.Text = "قطعات يدكي"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood), Shown As List(Of String) = Nothing, Failed As Exception = Nothing
+            Shown = Dialogs.Answering(Of Form)(Sub() Members.Invoke(G.GrpCode, "OnKeyDown", New KeyEventArgs(Keys.F2)),
+                Sub(D)
+                    If TypeOf D Is frmGoodGrpEdit Then
+                        Dim E = CType(D, frmGoodGrpEdit), Act = Edits.Dequeue()
+                        WhenActive(E, Sub() Act(E), Sub(Ex) Failed = Ex)
+                        Exit Sub
+                    End If
+                    Dim T = CType(D, frmGrpGoodTree)
+                    T.BeginInvoke(Sub()
+                                      Try
+                                          Dim Root = T.TreeView1.Nodes(0)
+                                          Clicked(T.TreeView1, Root, MouseButtons.Left)
+                                          For Each Want In {({"ابزار 931"}), ({"ابزار 931", "قطعات 932"})}
+                                              Clicked(T.TreeView1, Root, MouseButtons.Right)
+                                              T.pop_new.PerformClick()
+                                              Assert.Equal(Want, Texts(Root))
+                                          Next
+                                          Root.Expand()
+                                          Clicked(T.TreeView1, Root.Nodes(1), MouseButtons.Right)
+                                          T.pop_Modify.PerformClick()
+                                          Assert.Equal({"ابزار 931", "قطعات يدكي 932"}, Texts(Root))
+                                          Clicked(T.TreeView1, Root.Nodes(1), MouseButtons.Left)
+                                          T.Command1.PerformClick()
+                                      Catch Ex As Exception
+                                          If Failed Is Nothing Then Failed = Ex
+                                          T.Close()
+                                      End Try
+                                  End Sub)
+                End Sub)
+            If Failed IsNot Nothing Then Throw Failed
+            Assert.Equal({"شرح وارد نشده"}, Shown)
+            Assert.Equal("932", G.GrpCode.Text)
+            Assert.Equal("قطعات يدكي", G.GrpName.Text)
+        End Sub)
+        Assert.Equal("ابزار|قطعات يدكي", String.Join("|", SQLLib.SelectX("Select GName From GoodGroup Where GCode In (N'931', N'932') And PGId Is Null And CatType = 1 Order By GCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))
+        SQLLib.ExecuteX("Delete From GoodGroup Where GCode In (N'931', N'932')")
+    End Sub
+End Class
