@@ -94,4 +94,51 @@ Public Class InvAccJobs2Tests
         Assert.Equal("ابزار|قطعات يدكي", String.Join("|", SQLLib.SelectX("Select GName From GoodGroup Where GCode In (N'931', N'932') And PGId Is Null And CatType = 1 Order By GCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))
         SQLLib.ExecuteX("Delete From GoodGroup Where GCode In (N'931', N'932')")
     End Sub
+    ' The detail-group tree from the ribbon: two groups added under its root (one first without a name), one renamed, each shown in the tree once.
+    <Fact>
+    Public Sub DetailGroupsAddedAndRenamedAreShownOnceUnderTheTreesRoot()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From A_detailGroup Where groupCode In (931, 932)")
+        Dim Edits As New Queue(Of Action(Of frmdetailGroupItem)), Failed As Exception = Nothing
+        Edits.Enqueue(Sub(E)
+                          E.groupCode.Text = "931"
+                          Pressed(E.cmdOk)
+                          E.groupName.Text = "پيمانكاران"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        Edits.Enqueue(Sub(E)
+                          Assert.Equal("ساختار گروه", E.txtParent.Text)
+                          E.groupCode.Text = "932"
+                          E.groupName.Text = "نمايندگان"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        Edits.Enqueue(Sub(E)
+                          Assert.Equal("نمايندگان", E.groupName.Text)
+                          E.groupName.Text = "نمايندگان فروش"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "ساختار درختي طبقات تفصيل", Sub(F)
+            Dim T = CType(F, frmdetailGroup), Root = T.TreeView1.Nodes(0)
+            Dim Shown = Dialogs.Answering(Of frmdetailGroupItem)(Sub()
+                                                                     Clicked(T.TreeView1, Root, MouseButtons.Left)
+                                                                     For Each Want In {({"پيمانكاران 931"}), ({"پيمانكاران 931", "نمايندگان 932"})}
+                                                                         Clicked(T.TreeView1, Root, MouseButtons.Right)
+                                                                         T.contextpop_new.PerformClick()
+                                                                         Assert.Equal(Want, Texts(Root))
+                                                                     Next
+                                                                     Root.Expand()
+                                                                     Clicked(T.TreeView1, Root.Nodes(1), MouseButtons.Right)
+                                                                     T.contextpop_Modify.PerformClick()
+                                                                 End Sub, Sub(E)
+                                                                              Dim Act = Edits.Dequeue()
+                                                                              WhenActive(E, Sub() Act(E), Sub(Ex) Failed = Ex)
+                                                                          End Sub)
+            If Failed IsNot Nothing Then Throw Failed
+            Assert.Equal({"شرح وارد نشده"}, Shown)
+            Assert.Equal({"پيمانكاران 931", "نمايندگان فروش 932"}, Texts(Root))
+            Assert.Equal(1, T.TreeView1.Nodes.Count)
+        End Sub)
+        Assert.Equal("پيمانكاران|نمايندگان فروش", String.Join("|", SQLLib.SelectX("Select groupName From A_detailGroup Where groupCode In (931, 932) And parentId Is Null Order By groupCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))
+        SQLLib.ExecuteX("Delete From A_detailGroup Where groupCode In (931, 932)")
+    End Sub
 End Class

@@ -50,8 +50,9 @@ Friend Class frmdetailGroup
             For Each row As DataRow In record_.Rows
                 Depth(CInt(Int(CDbl(row("GroupId"))))) = CShort(Depth(CInt(Int(CDbl(Mid(ParentKey, 2))))) + 1)
                 TreeView1.SelectedNode = TreeView1.Nodes(ParentKey)
-                TreeView1.Nodes.Add("R" & row("GroupId") _
-                                    , row("groupName") + " " + row("groupCode") _
+                ' Under the root; a group already shown is skipped, so adding one reloads only the new row. The int code is joined by &.
+                If TreeView1.SelectedNode.Nodes.IndexOfKey("R" & row("GroupId")) < 0 Then TreeView1.SelectedNode.Nodes.Add("R" & row("GroupId") _
+                                    , row("groupName") & " " & row("groupCode") _
                                     , Depth(CInt(Int(CDbl(row("GroupId"))))))
             Next
         Else
@@ -66,7 +67,7 @@ Friend Class frmdetailGroup
                     ' Depth doubles as the image index, capped at 10, the last image. For example,
                     ' the root is 1, top-level groups are 2 and their children are 3, while depth
                     ' 12 shows image 10.
-                    TreeView1.SelectedNode.Nodes.Add("R" & row.Item("GroupId"), Trim(row.Item("groupName")) & " " + row.Item("groupCode"), IIf(Depth(CInt(Int(CDbl(row("GroupId"))))) > 9, 10, Depth(CInt(Int(CDbl(row("GroupId")))))))
+                    TreeView1.SelectedNode.Nodes.Add("R" & row.Item("GroupId"), Trim(row.Item("groupName")) & " " & row.Item("groupCode"), IIf(Depth(CInt(Int(CDbl(row("GroupId"))))) > 9, 10, Depth(CInt(Int(CDbl(row("GroupId")))))))
                 End If
             Next
         End If
