@@ -141,4 +141,43 @@ Public Class InvAccJobs2Tests
         Assert.Equal("پيمانكاران|نمايندگان فروش", String.Join("|", SQLLib.SelectX("Select groupName From A_detailGroup Where groupCode In (931, 932) And parentId Is Null Order By groupCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))
         SQLLib.ExecuteX("Delete From A_detailGroup Where groupCode In (931, 932)")
     End Sub
+    ' The locations tree from the ribbon: a location added under the company (first without a name) and renamed, shown in the tree each time.
+    <Fact>
+    Public Sub LocationAddedAndRenamedIsShownInTheLocationsTree()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From I_Location Where LcnCode = N'W1R9'")
+        Dim Edits As New Queue(Of Action(Of frmModLcn)), Failed As Exception = Nothing
+        Edits.Enqueue(Sub(E)
+                          Assert.StartsWith("W1R...", E.LcnCode.Text)
+                          E.LcnCode.Text = "W1R9"
+                          E.LcnName.Text = ""
+                          Pressed(E.cmdOk)
+                          E.LcnName.Text = "قسمت مواد"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        Edits.Enqueue(Sub(E)
+                          Assert.Equal("قسمت مواد", E.LcnName.Text)
+                          E.LcnName.Text = "قسمت مواد اوليه"
+                          Pressed(E.cmdOk)
+                      End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "تعیین استقرار کالا در انبار", Sub(F)
+            Dim T = CType(F, frmLocationTree)
+            Dim Shown = Dialogs.Answering(Of frmModLcn)(Sub()
+                                                            Clicked(T.TreeView1, T.TreeView1.Nodes(0), MouseButtons.Right)
+                                                            T.pop_new.PerformClick()
+                                                            Assert.Contains("W1R9 ● قسمت مواد", Texts(T.TreeView1.Nodes(0)))
+                                                            Dim N = T.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(X) X.Text = "W1R9 ● قسمت مواد")
+                                                            Clicked(T.TreeView1, N, MouseButtons.Right)
+                                                            T.pop_Modify.PerformClick()
+                                                        End Sub, Sub(E)
+                                                                     Dim Act = Edits.Dequeue()
+                                                                     WhenActive(E, Sub() Act(E), Sub(Ex) Failed = Ex)
+                                                                 End Sub)
+            If Failed IsNot Nothing Then Throw Failed
+            Assert.Equal({"شرح وارد نشده"}, Shown)
+            Assert.Contains("W1R9 ● قسمت مواد اوليه", Texts(T.TreeView1.Nodes(0)))
+        End Sub)
+        Assert.Equal("قسمت مواد اوليه|1|0", String.Join("|", SQLLib.SelectX("Select LcnName, InvCode, LcnType From I_Location Where LcnCode = N'W1R9' And LcnPID Is Null").Rows(0).ItemArray))
+        SQLLib.ExecuteX("Delete From I_Location Where LcnCode = N'W1R9'")
+    End Sub
 End Class

@@ -281,6 +281,8 @@ Friend Class frmModLcn
         ' Finished saving the record, Remove cursor.
 
         Me.Cursor = Cursors.Default
+        ' The code is saved: closing checks it no more (Mono validates every box on Close).
+        LcnCode.CausesValidation = False
         Me.Close()
         Exit Sub
 
