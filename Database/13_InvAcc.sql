@@ -771,3 +771,34 @@ BEGIN
     END
 END
 GO
+-- A good's state in each warehouse it moved in (frmGoodStock): the year's opening (year-transfer receipts, class 6), receipts, returns
+-- from deliveries, deliveries, returns of receipts, the stock they leave, last year's receipts and deliveries, the last stocktaking's
+-- count, and the good's unit, placement and order points. Requests, part number, grade, DIN and mark have no column to come from.
+CREATE PROCEDURE I_spGoodState @FinancYear nvarchar(4), @GoodCode nvarchar(30) = '%', @GoodName nvarchar(200) = '%'
+AS
+BEGIN
+    DECLARE @PrevYear nvarchar(4)
+    SET @PrevYear = CAST(CAST(@FinancYear AS int) - 1 AS nvarchar(4))
+    SELECT g.GoodCode, g.GoodName, g.CountUnit, g.PlaceDsc, g.MinStock, g.MinStock3, g.OrderAmount, h.InvCode, i.InvName,
+        SUM(CASE WHEN h.FinancYear = @FinancYear AND h.RDType = 1 AND t.RDClassCode = 6 THEN d.Amount ELSE 0 END) AS FirstAmount,
+        SUM(CASE WHEN h.FinancYear = @FinancYear AND h.RDType = 1 AND ISNULL(t.RDClassCode, 0) <> 6 AND ISNULL(t.BackFlag, 0) = 0 THEN d.Amount ELSE 0 END) AS InAmount,
+        SUM(CASE WHEN h.FinancYear = @FinancYear AND h.RDType = 1 AND t.BackFlag = 1 THEN d.Amount ELSE 0 END) AS BackInAmount,
+        SUM(CASE WHEN h.FinancYear = @FinancYear AND h.RDType = 2 AND ISNULL(t.BackFlag, 0) = 0 THEN d.Amount ELSE 0 END) AS OutAmount,
+        SUM(CASE WHEN h.FinancYear = @FinancYear AND h.RDType = 2 AND t.BackFlag = 1 THEN d.Amount ELSE 0 END) AS BackOutAmount,
+        SUM(CASE WHEN h.FinancYear = @FinancYear THEN (3 - 2 * h.RDType) * d.Amount ELSE 0 END) AS Stock,
+        SUM(CASE WHEN h.FinancYear = @PrevYear AND h.RDType = 1 THEN d.Amount ELSE 0 END) AS BFInAmount,
+        SUM(CASE WHEN h.FinancYear = @PrevYear AND h.RDType = 2 THEN d.Amount ELSE 0 END) AS BFOutAmount,
+        (SELECT TOP 1 COALESCE(v.ThirdAmount, v.SecondAmount, v.FirstAmount) FROM I_InvVerify v
+         WHERE v.GoodCode = g.GoodCode AND v.InvCode = h.InvCode ORDER BY v.ToDate DESC) AS InvVerify,
+        CAST(NULL AS float) AS BuyReq, CAST(NULL AS float) AS totBuyReq, CAST(NULL AS float) AS UseReq, CAST(NULL AS float) AS TotUseReq,
+        CAST(NULL AS nvarchar(50)) AS PartPlanNo, CAST(NULL AS nvarchar(50)) AS grade, CAST(NULL AS nvarchar(50)) AS dinn, CAST(NULL AS nvarchar(50)) AS mark
+    FROM Good g
+    JOIN GoodRecDlv d ON d.GoodCode = g.GoodCode
+    JOIN GoodRecDlvH h ON h.idRD = d.idRD
+    JOIN Inventory i ON i.InvCode = h.InvCode
+    LEFT JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+    WHERE g.GoodCode LIKE @GoodCode AND g.GoodName LIKE @GoodName AND h.FinancYear IN (@FinancYear, @PrevYear)
+    GROUP BY g.GoodCode, g.GoodName, g.CountUnit, g.PlaceDsc, g.MinStock, g.MinStock3, g.OrderAmount, h.InvCode, i.InvName
+    ORDER BY g.GoodCode, h.InvCode
+END
+GO

@@ -180,4 +180,33 @@ Public Class InvAccJobs2Tests
         Assert.Equal("قسمت مواد اوليه|1|0", String.Join("|", SQLLib.SelectX("Select LcnName, InvCode, LcnType From I_Location Where LcnCode = N'W1R9' And LcnPID Is Null").Rows(0).ItemArray))
         SQLLib.ExecuteX("Delete From I_Location Where LcnCode = N'W1R9'")
     End Sub
+    ' A receipt or delivery of warehouse 1 with one line of good 1001 (as InvAccJobsTests seeds one).
+    Private Shared Sub Voucher(ByVal Year As String, ByVal RDType As Integer, ByVal TypeNo As Integer, ByVal RDNo As Integer, ByVal Amount As Double)
+        SQLLib.ExecuteX("I_spDeleteRecDlv N'" & Year & "', " & RDType & ", 1, " & RDNo)
+        SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" & RDType & ", N'" & Year & "', 1, " & RDNo & ", " & TypeNo & ", " & DateConvert.DtoN(Year & "/02/01") & ", N'" & Year & "/02/01')")
+        SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, " & RDType & ", N'" & Year & "', 1, " & RDNo & ", 1, N'1001', " & Amount & " From GoodRecDlvH Where RDType = " & RDType & " And FinancYear = N'" & Year & "' And InvCode = 1 And RDNo = " & RDNo)
+    End Sub
+
+    ' The good's state: after two receipts and a delivery this year and a receipt last year, the search by its code shows them and the stock left.
+    <Fact>
+    Public Sub GoodStateShowsTheYearsReceiptsDeliveriesAndStock()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Dim Made = {({"1405", "1", "101", "9311", "10"}), ({"1405", "1", "101", "9312", "5"}), ({"1405", "2", "201", "9313", "4"}), ({"1404", "1", "101", "9314", "7"})}
+        Try
+            For Each V In Made
+                Voucher(V(0), CInt(V(1)), CInt(V(2)), CInt(V(3)), CDbl(V(4)))
+            Next
+            MainTests.FromRibbon("حسابداري انبار", "وضعيت كالا", Sub(F)
+                Dim S = CType(F, frmGoodStock)
+                S.txtCode.Text = "1001"
+                Assert.Empty(Dialogs.Answering(Sub() S.cmdSrch.PerformClick()))
+                Assert.Equal({"1001", "15", "0", "4", "0", "11", "7", "0"}, {S.txtGoodCode.Text, S.txtRcvAmount.Text, S.txtBackRcvAmount.Text, S.txtDlvAmount.Text, S.txtBackDlvAmount.Text, S.Text1.Text, S.Text12.Text, S.Text13.Text})
+                Assert.Equal(" گردش در انبار مركزي", S.Frame3.Text)
+            End Sub)
+        Finally
+            For Each V In Made
+                SQLLib.ExecuteX("I_spDeleteRecDlv N'" & V(0) & "', " & V(1) & ", 1, " & V(3))
+            Next
+        End Try
+    End Sub
 End Class

@@ -32,8 +32,9 @@ Friend Class frmGoodStock
 
             ' When nothing matches, the previous results stay on screen.
             If drGoodList.HasRows = True Then
-                ' The data source must be assigned before the reader is closed below.
-                adcRepSource.DataSource = drGoodList
+                ' The data source must be assigned before the reader is closed below; its rows are bound as a table (Mono's BindingSource takes no data reader).
+                adcRepSource.DataSource = New DataTable
+                adcRepSource.DataSource.Load(drGoodList)
                 AddDataBindingcontrol()
                 drGoodList.Close()
             End If
@@ -43,7 +44,8 @@ Friend Class frmGoodStock
             drGoodList = SQLLib.ExecuteWithRows(wStr, False, 200, False, True, 0, Nothing)
 
             If drGoodList.HasRows = True Then
-                adcRepSource.DataSource = drGoodList
+                adcRepSource.DataSource = New DataTable
+                adcRepSource.DataSource.Load(drGoodList)
                 adcRepSource.ResetBindings(False)
                 drGoodList.Close()
             End If
