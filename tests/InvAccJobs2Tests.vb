@@ -209,4 +209,53 @@ Public Class InvAccJobs2Tests
             Next
         End Try
     End Sub
+    ' The goods codes the open dashboard viewer's grid shows.
+    Private Shared Function DashboardCodes(ByVal V As frmDashboardViewer) As String()
+        Dim G = CType(CType(V.dashboardViewer1.Controls(0), TabControl).TabPages(0).Controls(0), DataGridView)
+        Return G.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("GoodCode").Value)).ToArray()
+    End Function
+
+    ' A dashboard designed over the goods report (filtered to one good) and saved is shown by the main window as it opens (AddDashboard);
+    ' the viewer's query button takes another filter, saves it and shows its rows.
+    <Fact>
+    Public Sub DashboardSavedFromAReportIsShownByTheMainWindowAndItsQueryIsChanged()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From Z_Dashboards Where ReportId = 503001")
+        Try
+            Ui.Run(Sub()
+                       Dim G As New frmReportGenerator
+                       G.outcall(503001, False, "فهرست كالاها")
+                       G.reportField.StartEditing(1, 4) : G.reportField.EditText = "1001" : G.reportField.FinishEditing()
+                       Dim Shown = Dialogs.Answering(Of frmDashboardDesigner)(Sub() Members.Invoke(G, "CmdDash_Click", G.CmdDash, EventArgs.Empty),
+                           Sub(D) D.BeginInvoke(Sub()
+                                                    D.txtName.Text = "كالاي 1001"
+                                                    D.txtOrder.Text = "1"
+                                                    D.cmdSave.PerformClick()
+                                                    D.cmdExit.PerformClick()
+                                                End Sub))
+                       G.Close()
+                       Assert.Equal({"وضعیت ذخیره شد"}, Shown)
+                   End Sub)
+            Assert.Equal("كالاي 1001|3", String.Join("|", SQLLib.SelectX("Select DashboardName, SysCode From Z_Dashboards Where ReportId = 503001").Rows(0).ItemArray))
+            Ui.Run(Sub()
+                       Dim M As New frmMain
+                       Try
+                           Assert.Empty(Dialogs.Answering(Sub() M.Show()))
+                           Dim V = M.MdiChildren.OfType(Of frmDashboardViewer).Single
+                           Assert.Equal({"1001"}, DashboardCodes(V))
+                           Dialogs.Answering(Of frmReportGenerator)(Sub() Members.Invoke(V.BtnViewQuery, "OnClick", New Object() {Nothing}),
+                               Sub(R) R.BeginInvoke(Sub()
+                                                        R.reportField.StartEditing(1, 4) : R.reportField.EditText = "1002" : R.reportField.FinishEditing()
+                                                        R.returnButton.PerformClick()
+                                                    End Sub))
+                           Assert.Equal({"1002"}, DashboardCodes(V))
+                       Finally
+                           M.Close()
+                       End Try
+                   End Sub)
+            Assert.Contains("1002", CStr(TestDb.Scalar("Select Query From Z_Dashboards Where ReportId = 503001")))
+        Finally
+            SQLLib.ExecuteX("Delete From Z_Dashboards Where ReportId = 503001")
+        End Try
+    End Sub
 End Class
