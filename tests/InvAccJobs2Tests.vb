@@ -258,4 +258,63 @@ Public Class InvAccJobs2Tests
             SQLLib.ExecuteX("Delete From Z_Dashboards Where ReportId = 503001")
         End Try
     End Sub
+    ' A report of the system's report tree (plain setup, as ReportTreeTests makes them): its fields (fieldName, persianName, typeId, fieldClass).
+    Private Shared Sub TreeReport(ByVal Id As Integer, ByVal Name As String, ByVal ViewName As String, ByVal ViewClass As Integer, ByVal Fields(,) As Object)
+        SQLLib.ExecuteX("Delete From Z_Report Where reportId = " & Id & " Delete From Z_ReportInGroup Where reportId = " & Id & " Delete From Z_ReportField Where reportId = " & Id &
+                        " Insert Into Z_Report (reportId, reportName, path, viewName, viewClass) Values (" & Id & ", N'" & Name & "', N'\..\Indiv\', N'" & ViewName & "', " & ViewClass & ")" &
+                        " Insert Into Z_ReportInGroup (groupId, reportId) Values (9331, " & Id & ")")
+        For R = 0 To Fields.GetLength(0) - 1
+            SQLLib.ExecuteX("Insert Into Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass) Values (" & Id & ", " & (R + 1) & ", N'" & Fields(R, 0) & "', N'" & Fields(R, 1) & "', " & Fields(R, 2) & ", 1, " & Fields(R, 3) & ")")
+        Next
+    End Sub
+
+    ' The rows a report of the tree shows: its node clicked, Values typed into its field rows (row, value), then its view button.
+    Private Shared Function RanFromTheTree(ByVal Id As Integer, ByVal Values(,) As Object) As DataTable
+        Dim F As New frmReports
+        Try
+            F.showForm()
+            Dim N As TreeNode = F.reportTree.Nodes.Find("N9331 R" & Id, True).Single
+            N.EnsureVisible()
+            Members.Invoke(F.reportTree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, N.Bounds.X + 2, N.Bounds.Y + 2, 0))
+            Members.Invoke(F.reportTree, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(N, MouseButtons.Left, 1, N.Bounds.X + 2, N.Bounds.Y + 2))
+            Dim G = F.MdiChildren.OfType(Of frmReportGenerator).Single
+            For R = 0 To Values.GetLength(0) - 1
+                G.reportField.StartEditing(Values(R, 0), 4) : G.reportField.EditText = Values(R, 1) : G.reportField.FinishEditing()
+            Next
+            Assert.Empty(Dialogs.Answering(Sub() G.viewButton.PerformClick()))
+            Dim V As frmreportview = Application.OpenForms.OfType(Of frmreportview).Single
+            Dim T = CType(V.viewGrid.DataSource, DataTable)
+            V.Close()
+            Return T
+        Finally
+            F.Close()
+        End Try
+    End Function
+
+    ' Report types that run a table function (viewClass 2) and a procedure (viewClass 3), run from the report tree with their parameters typed:
+    ' the stock to a day of the receipts and delivery made, and the good's state.
+    <Fact>
+    Public Sub FunctionAndProcedureReportsRunFromTheReportTree()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Dim Made = {({"1405", "1", "101", "9321", "10"}), ({"1405", "2", "201", "9322", "4"})}
+        Try
+            For Each V In Made
+                Voucher(V(0), CInt(V(1)), CInt(V(2)), CInt(V(3)), CDbl(V(4)))
+            Next
+            SQLLib.ExecuteX("Delete From Z_ReportGroup Where groupId = 9331 Insert Into Z_ReportGroup (groupId, parentId, name, systemId, GroupOrder) Values (9331, NULL, N'موجودي', 3, 1)")
+            TreeReport(503933, "موجودي تا تاريخ", "dbo.I_toDateStock", 2, {{"@FinancYear", "سال", 2, 2}, {"@ToDate", "تا روز", 1, 2}, {"InvCode", "انبار", 1, 1}, {"GoodCode", "كد كالا", 2, 1}, {"Stock", "موجودي", 1, 1}})
+            TreeReport(503934, "وضعيت كالا", "I_spGoodState", 3, {{"@FinancYear", "سال", 2, 2}, {"@GoodCode", "كد كالا", 2, 2}, {"@GoodName", "شرح كالا", 2, 2}})
+            Ui.Run(Sub()
+                       Dim T = RanFromTheTree(503933, {{1, "1405"}, {2, CStr(DateConvert.DtoN("1405/12/29"))}})
+                       Assert.Equal({"1|1001|6"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Join("|", R("InvCode"), R("GoodCode"), R("Stock"))).ToArray())
+                       T = RanFromTheTree(503934, {{1, "1405"}, {2, "1001"}})
+                       Assert.Equal({"1001|انبار مركزي|10|4|6"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Join("|", R("GoodCode"), R("InvName"), R("InAmount"), R("OutAmount"), R("Stock"))).ToArray())
+                   End Sub)
+        Finally
+            SQLLib.ExecuteX("Delete From Z_ReportField Where reportId In (503933, 503934) Delete From Z_ReportInGroup Where groupId = 9331 Delete From Z_Report Where reportId In (503933, 503934) Delete From Z_ReportGroup Where groupId = 9331")
+            For Each V In Made
+                SQLLib.ExecuteX("I_spDeleteRecDlv N'" & V(0) & "', " & V(1) & ", 1, " & V(3))
+            Next
+        End Try
+    End Sub
 End Class
