@@ -70,13 +70,13 @@ Friend Class frmGoodInOutSaveAs
             rsRShow.Dispose()
         End If
 
-        ' Kept and written back after outcall so the parent ends on the same inventory.
+        ' Kept and written back after outcall so the parent ends on the same inventory (in the column's own type: Mono's ComboBox matches SelectedValue without converting).
         invCode = frmParent.dcmInvCode.SelectedValue
 
 
 
         frmParent.outcall((1), varType, CShort(cmbRDType.SelectedIndex), "", 0, 0, False, Nothing)
-        frmParent.dcmInvCode.SelectedValue = CStr(invCode)
+        frmParent.dcmInvCode.SelectedValue = invCode
         frmParent.cmbRDType.SelectedIndex = cmbRDType.SelectedIndex
         frmParent.cmbRDType_Leave(Nothing, New EventArgs())
         frmParent.dcmTypeNo.SelectedValue = dcmTypeNo.SelectedValue
