@@ -47,7 +47,6 @@ CREATE TABLE A_AccDocItems (
     RDType smallint NULL,
     RDNo int NULL,
     BaseYear nvarchar(4) NULL,
-    BaseTypeNo smallint NULL,
     BaseNo int NULL
 )
 GO
@@ -522,8 +521,8 @@ BEGIN
                    N'DELETE FROM ' + @D + N'A_AccDocuments WHERE FinancYear = @Y AND TempDocNo = @NewNo ' +
                    N'INSERT INTO ' + @D + N'A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AlDocNo, TotalDocNo, AutoFlag, SystemCode, UserCode, OKUserCode, DocStatus, DocOpCode) ' +
                    N'SELECT FinancYear, @NewNo, DocDesc, DocDate, strDocDate, AlDocNo, TotalDocNo, AutoFlag, ISNULL(SystemCode, @SystemCode), @UserCode, OKUserCode, DocStatus, DocOpCode FROM ' + @S + N'A_AccDocuments WHERE FinancYear = @Y AND TempDocNo = @No ' +
-                   N'INSERT INTO ' + @D + N'A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount, SecondAmount, GoodCode, InvCode, RDType, RDNo, BaseYear, BaseTypeNo, BaseNo) ' +
-                   N'SELECT FinancYear, @NewNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount, SecondAmount, GoodCode, InvCode, RDType, RDNo, BaseYear, BaseTypeNo, BaseNo FROM ' + @S + N'A_AccDocItems WHERE FinancYear = @Y AND TempDocNo = @No ORDER BY idRow'
+                   N'INSERT INTO ' + @D + N'A_AccDocItems (FinancYear, TempDocNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount, SecondAmount, GoodCode, InvCode, RDType, RDNo, BaseYear, BaseNo) ' +
+                   N'SELECT FinancYear, @NewNo, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, DetailAccCode3, ArticleDesc, DebtPrice, CredPrice, Amount, SecondAmount, GoodCode, InvCode, RDType, RDNo, BaseYear, BaseNo FROM ' + @S + N'A_AccDocItems WHERE FinancYear = @Y AND TempDocNo = @No ORDER BY idRow'
         EXEC sp_executesql @Sql, N'@Y nvarchar(4), @No int, @NewNo int, @UserCode int, @SystemCode int', @Y, @No, @NewNo, @UserCode, @SystemCode
         IF @NewNo = @No
             UPDATE #TempDocNo SET Operation = 0, [Desc] = NULL WHERE FinancYear = @Y AND TempDocNo = @No

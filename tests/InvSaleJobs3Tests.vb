@@ -13,6 +13,23 @@ Public Class InvSaleJobs3Tests
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
     End Function
 
+    ' As MainTests.FromRibbon, for a screen that asks before it closes: the closing questions are answered.
+    Private Shared Sub FromRibbon(ByVal Tab As String, ByVal Button As String, ByVal Check As Action(Of Form))
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = Tab).Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = Button)
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Check(M.MdiChildren.Single)
+                   Finally
+                       Dialogs.Answering(Sub() M.Close())
+                   End Try
+               End Sub)
+    End Sub
+
     ' The lines of the error list (Errdlg) a modal form shows, which is then closed.
     Private Shared Function Listed(ByVal F As Form) As String()
         Dim L = F.Controls.Find("lstErrors", True).Cast(Of ListBox).SelectMany(Function(B) B.Items.Cast(Of Object).Select(Function(O) CStr(O))).ToArray
@@ -60,5 +77,44 @@ Public Class InvSaleJobs3Tests
                        SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
                    Next
                End Sub)
+    End Sub
+    ' Items of a receipt from an accounting document (frmRecPay_new's import button opens 006 FrmImportRecPayItems): the document's
+    ' lines on the chosen account are listed by the query and handed to the receipt's grid, one row each.
+    <Fact>
+    Public Sub ReceiptTakesItsItemsFromAnAccountingDocument()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9193 Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9193" &
+                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9193, 9194) Delete From RecPayType Where RPID = 9193" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9193, N'مشتري اول', 3)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9194, N'مشتري دوم', 3)" &
+                                   " Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9193, 1, N'وصول از سند', 11301)" &
+                                   " Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9193, N'مطالبات', 20100, N'1405/01/11')" &
+                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, CredPrice, Amount) Values (N'1405', 9193, 11301, 9193, N'فاكتور 1', 120000, 120000)" &
+                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, CredPrice, Amount) Values (N'1405', 9193, 11301, 9194, N'فاكتور 2', 80000, 80000)" &
+                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, Amount) Values (N'1405', 9193, 11101, 0, N'صندوق', 200000, 200000)")
+               End Sub)
+        FromRibbon("دريافت و پرداخت", "دريافت نقدي",
+                             Sub(G)
+                                 Dim F = CType(G, RP.frmRecPay_new)
+                                 Dim Listed As String() = Nothing
+                                 Dim Shown = Dialogs.Answering(Of Form)(Sub() F.CmdLoadExcel.PerformClick(),
+                                     Sub(D)
+                                         Dim Acc = C(D, "CmbAstCode")
+                                         Acc.SelectedIndex = CType(Acc.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CStr(R("AstAccCode")) = "11301")
+                                         C(D, "TxtDocNo").Text = "9193"
+                                         Assert.Empty(Dialogs.Answering(Sub() C(D, "cmdRet").PerformClick()))
+                                         Dim Found = C(D, "fgList")
+                                         Listed = Enumerable.Range(1, Found.Rows - 1).Select(Function(R) CStr(Found(R, 8) & " " & Val(Found(R, 9)) & " " & Found(R, 13))).ToArray
+                                         C(D, "cmdRowSave").PerformClick()
+                                         C(D, "cmdCancel").PerformClick()
+                                     End Sub)
+                                 Assert.Empty(Shown)
+                                 Assert.Equal({"9193 120000 مشتري اول", "9194 80000 مشتري دوم"}, Listed)
+                                 Dim L = F.fgList, Col = Function(N As String) Enumerable.Range(0, F.fgList.Cols).First(Function(K) F.fgList.ColumnCollection(K).Name = N)
+                                 Assert.Equal({"9193 9193 120000 فاكتور 1", "9193 9194 80000 فاكتور 2"},
+                                              Enumerable.Range(1, L.Rows - 1).Where(Function(R) CStr(L(R, Col("RPID"))) <> "").
+                                              Select(Function(R) L(R, Col("RPID")) & " " & L(R, Col("DetailCode1")) & " " & Val(L(R, Col("RowPrice"))) & " " & L(R, Col("RowDesc"))).ToArray)
+                             End Sub)
     End Sub
 End Class
