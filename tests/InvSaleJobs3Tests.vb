@@ -117,4 +117,49 @@ Public Class InvSaleJobs3Tests
                                               Select(Function(R) L(R, Col("RPID")) & " " & L(R, Col("DetailCode1")) & " " & Val(L(R, Col("RowPrice"))) & " " & L(R, Col("RowDesc"))).ToArray)
                              End Sub)
     End Sub
+    ' A receipt's picture (frmRecPay_new's scan button opens 006 frmScanMain): a picture file loaded for a saved receipt is stored
+    ' in R_RPPhoto and shown again when the screen reopens; scanning stops at the TWAIN source manager (twain_32.dll, a Windows DLL).
+    <Fact>
+    Public Sub ReceiptPictureLoadedFromAFileIsStoredAndScanningFindsNoSourceManager()
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "i17-receipt.png")
+        Using B As New Bitmap(40, 20)
+            B.SetPixel(3, 4, Color.Red)
+            B.Save(Pic, Imaging.ImageFormat.Png)
+        End Using
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From R_RPPhoto Where idRP In (Select idRP From RecPay Where ReceiveNo = 9195) Delete From RecPay Where ReceiveNo = 9195")
+               End Sub)
+        FromRibbon("دريافت و پرداخت", "دريافت نقدي",
+                   Sub(G)
+                       Dim F = CType(G, RP.frmRecPay_new)
+                       SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, SerialNo, Price, MaliatPrice, lastStatus, Description, DetailCode2, Account, RPPerson, strCheqDate, BankName, CheqNo, Branch)" &
+                                       " Values (N'1405', " & CInt(F.DeviceType.SelectedValue) & ", 9195, 1, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', N'', 50000, 0, 1, N'دريافت 9195', 0, N'', N'', N'', N'', 0, 1)")
+                       F.ReceiveNo.Text = "9195"
+                       Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F, "ReceiveNo_KeyDown", F.ReceiveNo, New KeyEventArgs(Keys.Enter))))
+                       Dim Scan = Function() As Form
+                                      CType(Members.Field(F, "_CmdAquire"), Button).PerformClick()
+                                      Return Application.OpenForms.Cast(Of Form).Last(Function(X) X.GetType.Name = "frmScanMain")
+                                  End Function
+                       Dim S = Scan()
+                       Assert.Null(C(S, "RecImage").Image)
+                       Assert.Equal({"بارگداری و دخیره انجام شد"}, Dialogs.Answering(Of Form)(Sub() C(S, "CmdLoadFrom").PerformClick(),
+                                                                                               Sub(D)
+                                                                                                   C(S, "CommonDialog1Open").FileName = Pic
+                                                                                                   D.Close()
+                                                                                               End Sub))
+                       ' turned a quarter and saved as shown
+                       C(S, "Cmdrotateright").PerformClick()
+                       Assert.Equal({"بارگداری و دخیره انجام شد"}, Dialogs.Answering(Sub() C(S, "CmdSave").PerformClick()))
+                       ' no source manager here: nothing is acquired
+                       Assert.Empty(Dialogs.Answering(Sub() C(S, "CmdScan").PerformClick()))
+                       Assert.Empty(S.MdiChildren)
+                       S.Close()
+                       S = Scan()
+                       Dim Img As Image = C(S, "RecImage").Image
+                       Assert.Equal("20x40", Img.Width & "x" & Img.Height)
+                       S.Close()
+                   End Sub)
+        Assert.Equal({"1"}, Rows("Select Count(*) From R_RPPhoto Where idRP In (Select idRP From RecPay Where ReceiveNo = 9195)"))
+    End Sub
 End Class
