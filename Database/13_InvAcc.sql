@@ -771,3 +771,123 @@ BEGIN
     END
 END
 GO
+-- 013 costing (issue 14, second half): consignment to final, in-transit difference, product costing, material shares, adjustments
+-- Suppliers of consignment goods: the groups under group 416 (frmConvertDocAtoG, frmTamin, FrmGRDBLoadFrom), each with its detail account in Capacity.
+IF NOT EXISTS (SELECT 1 FROM GoodGroup WHERE GID = 416)
+BEGIN
+    SET IDENTITY_INSERT GoodGroup ON
+    INSERT INTO GoodGroup (GID, GName, PGId) VALUES (416, N'تامين كنندگان امانی', 0)
+    SET IDENTITY_INSERT GoodGroup OFF
+END
+GO
+-- Value added tax and levy per cent of a financial year (frmConvertDocAtoG reads them for the goods marked Standard).
+CREATE TABLE A_MaliatArzeshAfzode (
+    FinancYear nvarchar(4) NOT NULL PRIMARY KEY,
+    MaliatPer float NOT NULL DEFAULT 0,
+    AvarezPer float NOT NULL DEFAULT 0
+)
+GO
+INSERT INTO A_MaliatArzeshAfzode (FinancYear, MaliatPer, AvarezPer) VALUES (N'1405', 9, 1)
+GO
+-- The monthly draft of a supplier's consignment goods sold, turned into a final purchase (frmConvertDocAtoG); TempDocNo: its voucher.
+CREATE TABLE I_AmaniToGhati (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FinancYear nvarchar(4) NOT NULL,
+    Month int NOT NULL,
+    GID int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    PSaleAmount float NULL, PSaleFee float NULL, PSalePrice float NULL,
+    PSaleRedOtherPrice float NULL, PSaleRedGoalPrice float NULL, PSaleRedPrice float NULL,
+    PJayezeAmount float NULL, PJayezeFee float NULL, PJayezePrice float NULL,
+    PSalePriceTax float NULL, PPricePure float NULL, PPriceGoal float NULL, RedAfter float NULL,
+    TempDocNo int NULL,
+    EslahiPrice float NULL, EslahiTax float NULL
+)
+GO
+-- The draft of supplier group @GId for month @Month of @FinancYear: its saved rows (SaveState 1, Id), else one new row (Flag ADD) per good
+-- of the group delivered in the month, with the amount delivered at the fee of its last receipt up to the month's end (@SaleType 0:
+-- consignment) or at its sale fee (1: sell-through), and the goal @Goal.
+CREATE PROCEDURE I_spDRAmaniToGhatiViewFinal @GId int, @FinancYear nvarchar(4), @Month int, @SaleType int = 0, @Goal float = 0
+AS
+BEGIN
+    DECLARE @GName nvarchar(200)
+    SELECT @GName = ISNULL(D.DetailAccDesc, G.GName) FROM GoodGroup G LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = G.Capacity WHERE G.GID = @GId
+    IF EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month)
+        SELECT 1 AS SaveState, A.FinancYear, A.Month, @GName AS GName, A.GoodCode, G.GoodName, ISNULL(A.PSaleAmount, 0) AS PSaleAmount,
+            ISNULL(A.PSaleFee, 0) AS PSaleFee, ISNULL(A.PSalePrice, 0) AS PSalePrice, ISNULL(A.PSaleRedGoalPrice, 0) AS PSaleRedGoalPrice,
+            ISNULL(A.PSaleRedOtherPrice, 0) AS PSaleRedOtherPrice, ISNULL(A.PSaleRedPrice, 0) AS PSaleRedPrice, ISNULL(A.PJayezeAmount, 0) AS PJayezeAmount,
+            ISNULL(A.PJayezeFee, 0) AS PJayezeFee, ISNULL(A.PJayezePrice, 0) AS PJayezePrice,
+            ISNULL(A.PSaleRedOtherPrice, 0) + ISNULL(A.PSaleRedGoalPrice, 0) + ISNULL(A.PSaleRedPrice, 0) + ISNULL(A.PJayezePrice, 0) AS PJayezeGoodKol,
+            ISNULL(A.RedAfter, 0) AS RedAfter, ISNULL(A.PSalePriceTax, 0) AS PSalePriceTax, ISNULL(A.PPricePure, 0) AS PPricePure, ISNULL(A.PPriceGoal, 0) AS PPriceGoal,
+            A.TempDocNo, ISNULL(A.EslahiPrice, 0) AS EslahiPrice,
+            CASE WHEN ISNULL(A.PSaleAmount, 0) = 0 THEN 0 ELSE ROUND(ISNULL(A.EslahiPrice, 0) / A.PSaleAmount, 3) END AS EslahiFee,
+            ISNULL(A.EslahiPrice, 0) - ISNULL(A.PSalePrice, 0) AS EslahiDiffPrice, ISNULL(A.EslahiTax, 0) AS EslahiTax,
+            ISNULL(A.EslahiPrice, 0) + ISNULL(A.EslahiTax, 0) AS EslahiPure, A.GID AS GId, A.Id, N'NOEDIT' AS Flag
+        FROM I_AmaniToGhati A JOIN Good G ON G.GoodCode = A.GoodCode
+        WHERE A.GID = @GId AND A.FinancYear = @FinancYear AND A.Month = @Month ORDER BY A.GoodCode
+    ELSE
+        SELECT 0 AS SaveState, @FinancYear AS FinancYear, @Month AS Month, @GName AS GName, S.GoodCode, S.GoodName, S.Amount AS PSaleAmount, S.Fee AS PSaleFee,
+            ROUND(S.Amount * S.Fee, 0) AS PSalePrice, 0 AS PSaleRedGoalPrice, 0 AS PSaleRedOtherPrice, 0 AS PSaleRedPrice, 0 AS PJayezeAmount,
+            0 AS PJayezeFee, 0 AS PJayezePrice, 0 AS PJayezeGoodKol, 0 AS RedAfter, 0 AS PSalePriceTax, ROUND(S.Amount * S.Fee, 0) AS PPricePure,
+            ISNULL(@Goal, 0) AS PPriceGoal, NULL AS TempDocNo, 0 AS EslahiPrice, 0 AS EslahiFee, 0 AS EslahiDiffPrice, 0 AS EslahiTax, 0 AS EslahiPure,
+            @GId AS GId, NULL AS Id, N'ADD' AS Flag
+        FROM (SELECT V.GoodCode, V.GoodName, SUM(V.Amount) AS Amount,
+                CASE WHEN @SaleType = 1 THEN ISNULL(MAX(G.SaleFee), 0)
+                    ELSE ISNULL((SELECT TOP 1 R.Fee FROM GoodRecDlvV R WHERE R.RDType = 1 AND R.FinancYear = @FinancYear AND R.GoodCode = V.GoodCode
+                        AND R.RDMonth <= @Month AND R.Fee IS NOT NULL ORDER BY R.RDDate DESC, R.RD_UID DESC), 0) END AS Fee
+            FROM GoodRecDlvV V JOIN Good G ON G.GoodCode = V.GoodCode
+            WHERE V.RDType = 2 AND V.FinancYear = @FinancYear AND V.RDMonth = @Month AND G.GID = @GId
+            GROUP BY V.GoodCode, V.GoodName) S
+        ORDER BY S.GoodCode
+END
+GO
+-- Issues the voucher of the saved draft of supplier group @GId for the month (frmConvertDocAtoG), dated the month's last day: per category of
+-- its goods, the stock account (GoodCategory.AstCode) is debited with the price less reductions and corrections, the value added tax
+-- account (Z_Config.TaxAst) with the tax, and the category's counter account (DivAstCode) with the supplier's detail account credited
+-- with the whole; @AutoFlag is the voucher's. Refuses a draft not saved, one that has its voucher, missing accounts.
+CREATE PROCEDURE I_spDRAmaniToGhatiInsertnew @GId int, @FinancYear nvarchar(4), @Month int, @SysCode smallint, @UserCode int, @AutoFlag smallint = 1
+AS
+BEGIN
+    DECLARE @Err nvarchar(250), @Date int, @Temp int, @idAutoDoc int, @Detail int, @Desc nvarchar(500), @TaxAst int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    SELECT @Detail = G.Capacity, @Desc = N'تبديل امانی به قطعی ' + ISNULL(D.DetailAccDesc, G.GName) + N' ماه ' + CAST(@Month AS nvarchar(2))
+    FROM GoodGroup G LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = G.Capacity WHERE G.GID = @GId
+    SELECT @TaxAst = NULLIF(TaxAst, 0) FROM Z_Config
+    IF NOT EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month) SET @Err = N'اطلاعات هنوز ثبت موقت نشده است'
+    ELSE IF EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month AND TempDocNo IS NOT NULL) SET @Err = N'سند اين ماه قبلا صادر شده است'
+    ELSE IF EXISTS (SELECT 1 FROM I_AmaniToGhati A JOIN Good G ON G.GoodCode = A.GoodCode LEFT JOIN GoodCategory C ON C.CatCode = G.CatCode
+        WHERE A.GID = @GId AND A.FinancYear = @FinancYear AND A.Month = @Month AND (C.AstCode IS NULL OR C.DivAstCode IS NULL)) SET @Err = N'حسابهاي طبقه كالا تعريف نشده است'
+    ELSE IF @TaxAst IS NULL AND EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month
+        AND ISNULL(PSalePriceTax, 0) + ISNULL(EslahiTax, 0) <> 0) SET @Err = N'حساب ماليات ارزش افزوده تعريف نشده است'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    IF @Month = 12 SELECT @Date = EndDate FROM A_FinancYearInf WHERE FinancYear = @FinancYear
+    ELSE SET @Date = dbo.DtoN(@FinancYear + N'/' + RIGHT(N'0' + CAST(@Month + 1 AS nvarchar(2)), 2) + N'/01') - 1
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+    VALUES (@FinancYear, @Temp, @Desc, @Date, dbo.NtoD(@Date), @AutoFlag, ISNULL(@SysCode, 3), @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+    CREATE TABLE #Cat (AstCode int, DivAstCode int, CatName nvarchar(200), Net float, Tax float)
+    INSERT INTO #Cat (AstCode, DivAstCode, CatName, Net, Tax)
+    SELECT C.AstCode, C.DivAstCode, C.CatName, ROUND(SUM(ISNULL(A.PPricePure, 0) - ISNULL(A.PSalePriceTax, 0) + ISNULL(A.EslahiPrice, 0)), 0),
+        ROUND(SUM(ISNULL(A.PSalePriceTax, 0) + ISNULL(A.EslahiTax, 0)), 0)
+    FROM I_AmaniToGhati A JOIN Good G ON G.GoodCode = A.GoodCode JOIN GoodCategory C ON C.CatCode = G.CatCode
+    WHERE A.GID = @GId AND A.FinancYear = @FinancYear AND A.Month = @Month
+    GROUP BY C.AstCode, C.DivAstCode, C.CatName
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, T.TotalAccCode, C.AstCode, @Desc + N' - ' + C.CatName, C.Net, 0
+    FROM #Cat C LEFT JOIN A_AstAccIdent T ON T.AstAccCode = C.AstCode WHERE C.Net <> 0
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, T.TotalAccCode, @TaxAst, @Desc, SUM(C.Tax), 0
+    FROM #Cat C LEFT JOIN A_AstAccIdent T ON T.AstAccCode = @TaxAst GROUP BY T.TotalAccCode HAVING SUM(C.Tax) <> 0
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, T.TotalAccCode, C.DivAstCode, @Detail, @Desc + N' - ' + C.CatName, 0, C.Net + C.Tax
+    FROM #Cat C LEFT JOIN A_AstAccIdent T ON T.AstAccCode = C.DivAstCode WHERE C.Net + C.Tax <> 0
+    UPDATE I_AmaniToGhati SET TempDocNo = @Temp WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month
+    RETURN 0
+END
+GO

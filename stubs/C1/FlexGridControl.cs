@@ -304,7 +304,7 @@ namespace C1.Win.C1FlexGrid
         public bool ShowCellLabels { get; set; }
         public bool ShowButtons { get; set; }
         public ShowSortPositionEnum ShowSortPosition { get; set; }
-        public SubtotalPositionEnum SubtotalPosition { get; set; } = SubtotalPositionEnum.BelowData;
+        public SubtotalPositionEnum SubtotalPosition { get; set; } = SubtotalPositionEnum.AboveData; // C1's default (designers write BelowData where a grid differs)
         public IComparer CustomComparer { get; set; }
         public FocusRectEnum FocusRect { get; set; } = FocusRectEnum.Light;
         public HighLightEnum HighLight { get; set; } = HighLightEnum.Always;
