@@ -891,3 +891,90 @@ BEGIN
     RETURN 0
 END
 GO
+-- Lines of deliveries of type @SourceType (Null: of each type a receipt type other than a transfer is based on) of @FinancYear up to @ToDate
+-- still in transit: the amount the receipts based on them have not taken.
+CREATE FUNCTION dbo.Ina_fnBeineRahi (@FinancYear nvarchar(4), @ToDate int, @SourceType smallint)
+RETURNS TABLE
+AS
+RETURN
+SELECT d.RD_UID, d.idRD, d.InvCode, d.GoodCode, d.BatchNo, d.BatchYear, d.Amount - ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS Remain,
+    CASE WHEN d.Amount = 0 THEN 0 ELSE ISNULL(d.Price, 0) / d.Amount END AS Fee
+FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+WHERE h.RDType = 2 AND h.FinancYear = @FinancYear AND h.RDDate <= @ToDate AND (h.TypeNo = @SourceType OR @SourceType IS NULL AND h.TypeNo IN
+        (SELECT BaseTypeNo FROM GoodRDType WHERE RDType = 1 AND BaseTypeClass = 2 AND ISNULL(RDClassCode, 0) <> 6))
+    AND d.Amount - ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) > 0
+GO
+-- Year-end in-transit difference (frmDocBeineRahi): for each warehouse, the lines of deliveries of type @SourceType (class @SourceRDType)
+-- still in transit at @ToDate come back by an adjustment receipt of type @RecType based on them (which closes them) and leave again by an
+-- adjustment delivery of type @DlvType, both dated @ToDate at the delivered fee; with @DocFlag 1 both get their warehouse vouchers.
+-- @Mode and @OpCode are the caller's fixed 0 and 150000 and change nothing. Refuses a date outside the year, missing types, nothing in transit.
+CREATE PROCEDURE Ina_spCloseBeineRahi @FinancYear nvarchar(4), @ToDate int, @SysCode smallint, @UserCode int, @Mode smallint, @SourceType smallint,
+    @SourceRDType smallint, @RecType smallint, @DlvType smallint, @DocFlag smallint = 1, @OpCode int = NULL
+AS
+BEGIN
+    DECLARE @Err nvarchar(250), @Inv smallint, @No int, @Id int
+    IF NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = @FinancYear AND @ToDate BETWEEN StartDate AND EndDate) SET @Err = N'تاريخ سند در سال مالي نيست'
+    ELSE IF NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = @RecType) OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 2 AND RecDlvType = @DlvType)
+        SET @Err = N'نوع رسيد و حواله تعديل تعريف نشده است'
+    ELSE IF NOT EXISTS (SELECT 1 FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, @SourceType)) SET @Err = N'كالاي بين راهي وجود ندارد'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #T (RD_UID int, InvCode smallint, GoodCode nvarchar(30), BatchNo int, BatchYear nvarchar(4), Remain float, Fee float)
+    INSERT INTO #T SELECT RD_UID, InvCode, GoodCode, BatchNo, BatchYear, Remain, Fee FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, @SourceType)
+    SELECT @Inv = MIN(InvCode) FROM #T
+    WHILE @Inv IS NOT NULL
+    BEGIN
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @FinancYear AND InvCode = @Inv
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, UserCode)
+        VALUES (1, @FinancYear, @Inv, @No, @RecType, @ToDate, dbo.NtoD(@ToDate), N'رسيد تعديل بين راهي', @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price, BatchNo, BatchYear, idBaseRD)
+        SELECT @Id, 1, @FinancYear, @Inv, @No, GoodCode, Remain, Fee, ROUND(Remain * Fee, 0), BatchNo, BatchYear, RD_UID FROM #T WHERE InvCode = @Inv ORDER BY RD_UID
+        IF @DocFlag = 1 EXEC INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @Id
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, UserCode)
+        VALUES (2, @FinancYear, @Inv, @No, @DlvType, @ToDate, dbo.NtoD(@ToDate), N'حواله تعديل بين راهي', @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price, BatchNo, BatchYear)
+        SELECT @Id, 2, @FinancYear, @Inv, @No, GoodCode, Remain, Fee, ROUND(Remain * Fee, 0), BatchNo, BatchYear FROM #T WHERE InvCode = @Inv ORDER BY RD_UID
+        IF @DocFlag = 1 EXEC INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @Id
+        SELECT @Inv = MIN(InvCode) FROM #T WHERE InvCode > @Inv
+    END
+    RETURN 0
+END
+GO
+-- The in-transit difference without receipt and delivery (frmDocBeineRahi): one voucher dated @ToDate bringing the value of every line
+-- still in transit back to stock, per category its stock account (AstCode) against its counter account (DivAstCode). Refuses as above.
+CREATE PROCEDURE Ina_spCloseBeineRahi_NoRecDlv @FinancYear nvarchar(4), @ToDate int, @SysCode smallint, @UserCode int, @Mode smallint = 0, @OpCode int = NULL
+AS
+BEGIN
+    DECLARE @Err nvarchar(250), @Temp int, @idAutoDoc int, @Desc nvarchar(200)
+    SET @Desc = N'سند اختلاف بين راهي انبار'
+    IF NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = @FinancYear AND @ToDate BETWEEN StartDate AND EndDate) SET @Err = N'تاريخ سند در سال مالي نيست'
+    ELSE IF NOT EXISTS (SELECT 1 FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL)) SET @Err = N'كالاي بين راهي وجود ندارد'
+    ELSE IF EXISTS (SELECT 1 FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL) T JOIN Good g ON g.GoodCode = T.GoodCode LEFT JOIN GoodCategory c ON c.CatCode = g.CatCode
+        WHERE c.AstCode IS NULL OR c.DivAstCode IS NULL) SET @Err = N'حسابهاي طبقه كالا تعريف نشده است'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+    VALUES (@FinancYear, @Temp, @Desc, @ToDate, dbo.NtoD(@ToDate), 1, ISNULL(@SysCode, 3), @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@ToDate, @UserCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.AstCode, @Desc + N' - ' + c.CatName, ROUND(SUM(T.Remain * T.Fee), 0), 0
+    FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL) T JOIN Good g ON g.GoodCode = T.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+    LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.AstCode GROUP BY c.CatName, c.AstCode, a.TotalAccCode
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.DivAstCode, @Desc + N' - ' + c.CatName, 0, ROUND(SUM(T.Remain * T.Fee), 0)
+    FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL) T JOIN Good g ON g.GoodCode = T.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+    LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.DivAstCode GROUP BY c.CatName, c.DivAstCode, a.TotalAccCode
+    RETURN 0
+END
+GO

@@ -64,4 +64,42 @@ Public Class InvAccCosting4Tests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_AmaniToGhati Where GID = " & GId & " Delete From GoodGroup Where GID = " & GId & " Delete From A_DetailAccIdent Where DetailAccCode = 9741"))
         End Try
     End Sub
+
+    ' At the year's end 2 of the 3 of 9742-1 sent by transfer delivery 1703 (1 received by receipt 1704 based on it) are still in transit:
+    ' source type 1703 ticks its adjustment types 2106/2107; the adjustment receipt (based on the line, which closes it) and delivery of 2 at
+    ' the fee 100 are saved with their vouchers; a second run finds nothing in transit and is refused.
+    <Fact>
+    Public Sub InTransitDifferenceIsPostedAtTheYearsEnd()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9742, 97411)
+                   SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (1703, 1704, 2106, 2107)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1703, N'حواله انتقال', 3)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, BaseFlag, BaseTypeClass, BaseTypeNo) Values (1, 1704, N'رسيد انتقال', 3, 1, 2, 1703)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 2106, N'رسيد تعديل بين راهي', 7)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 2107, N'حواله تعديل بين راهي', 7)" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (2, N'1405', 1, 97414, 1703, " & DateConvert.DtoN("1405/09/20") & ", N'1405/09/20')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, 2, N'1405', 1, 97414, N'9742-1', 3, 100, 300 From GoodRecDlvH Where RDType = 2 And RDNo = 97414" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 97414, 1704, " & DateConvert.DtoN("1405/09/21") & ", N'1405/09/21')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price, idBaseRD) Select H.idRD, 1, N'1405', 1, 97414, N'9742-1', 1, 100, 100, D.RD_UID From GoodRecDlvH H, GoodRecDlv D Where H.RDType = 1 And H.RDNo = 97414 And D.RDType = 2 And D.RDNo = 97414")
+               End Sub)
+        Dim Posted As Func(Of String) = Function() String.Join(" ", SQLLib.SelectX("Select H.TypeNo, H.StrDate, D.Amount, D.Price, Case When H.idEstDoc Is Null Then 0 Else 1 End From GoodRecDlvH H Join GoodRecDlv D On D.idRD = H.idRD Where H.TypeNo In (2106, 2107) And D.GoodCode = N'9742-1' Order By H.RDType").Rows.Cast(Of DataRow).Select(Function(R) String.Join("/", R.ItemArray)))
+        Try
+            FromRibbon(Of frmDocBeineRahi)("ثبت سند اختلاف بین راهی انبار(انتهای دوره مالی)",
+                       Sub(F)
+                           Dim Source = Ctl(Of ComboBox)(F, "CmbSource")
+                           Source.SelectedIndex = CType(Source.DataSource, DataTable).Rows.IndexOf(CType(Source.DataSource, DataTable).Select("RecDlvType = 1703")(0))
+                           Assert.Equal({"2106", "2107"}, {CStr(Ctl(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "chkComboRecDest").EditValue), CStr(Ctl(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "chkComboDlvDest").EditValue)})
+                           Ctl(Of CheckBox)(F, "chkRD").Checked = True
+                           F.mseToDate.Text = "1405/12/29"
+                           Assert.Equal({" عمليات انجام شد "}, InvAccCostingTests.SayingYes(Sub() F.okbutton.PerformClick()).ToArray())
+                           Assert.Equal("2106/1405/12/29/2/200/1 2107/1405/12/29/2/200/1", Posted())
+                           Assert.Contains(InvAccCostingTests.SayingYes(Sub() F.okbutton.PerformClick()), Function(S) S.Contains("كالاي بين راهي وجود ندارد"))
+                       End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Declare @I int Select @I = Min(idEstDoc) From GoodRecDlvH Where TypeNo In (2106, 2107)" &
+                                         " While @I Is Not Null Begin Exec INA_spDeleteDocWithIdRD @I Select @I = Min(idEstDoc) From GoodRecDlvH Where TypeNo In (2106, 2107) End" &
+                                         " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where TypeNo In (1703, 1704, 2106, 2107))" &
+                                         " Delete From GoodRecDlvH Where TypeNo In (1703, 1704, 2106, 2107) Delete From GoodRDType Where RecDlvType In (1703, 1704, 2106, 2107)"))
+        End Try
+    End Sub
 End Class

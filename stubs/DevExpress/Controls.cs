@@ -132,11 +132,12 @@ namespace DevExpress.XtraEditors.Controls
         public void AddRange(IEnumerable<T> items) => AddRange(items.ToArray());
         public void BeginUpdate() => updates++;
         public void EndUpdate() { updates--; if (updates == 0) Changed?.Invoke(); }
+        internal void EndUpdateQuiet() => updates--;
         protected override void InsertItem(int index, T item) { base.InsertItem(index, item); Notify(); }
         protected override void RemoveItem(int index) { base.RemoveItem(index); Notify(); }
         protected override void SetItem(int index, T item) { base.SetItem(index, item); Notify(); }
         protected override void ClearItems() { base.ClearItems(); Notify(); }
-        void Notify() { if (updates == 0) Changed?.Invoke(); }
+        protected void Notify() { if (updates == 0) Changed?.Invoke(); }
     }
 
     public class RadioGroupItemCollection : NotifyingCollection<RadioGroupItem>
@@ -169,7 +170,9 @@ namespace DevExpress.XtraEditors.Controls
         public CheckedListBoxItem(object value, string description, bool isChecked, bool enabled, object tag) : this(value, description, isChecked ? CheckState.Checked : CheckState.Unchecked, enabled, tag) { }
         public object Value { get; set; }
         public string Description { get; set; }
-        public CheckState CheckState { get; set; }
+        // A check changed in code reaches the editor's value (SynchronizeEditValueWithCheckedItems).
+        internal Action Changed; CheckState checkState;
+        public CheckState CheckState { get => checkState; set { if (checkState == value) return; checkState = value; Changed?.Invoke(); } }
         public bool Enabled { get; set; } = true;
         public object Tag { get; set; }
         public bool Checked { get => CheckState == CheckState.Checked; set => CheckState = value ? CheckState.Checked : CheckState.Unchecked; }
@@ -183,6 +186,7 @@ namespace DevExpress.XtraEditors.Controls
         public CheckedListBoxItem Add(object value, string description) { var i = new CheckedListBoxItem(value, description); base.Add(i); return i; }
         public CheckedListBoxItem Add(object value, string description, CheckState state, bool enabled) { var i = new CheckedListBoxItem(value, description, state, enabled); base.Add(i); return i; }
         public List<object> GetCheckedValues() => this.Where(i => i.CheckState == CheckState.Checked).Select(i => i.Value).ToList();
+        protected override void InsertItem(int index, CheckedListBoxItem item) { item.Changed = Notify; base.InsertItem(index, item); }
     }
 
     public class LookUpColumnInfo

@@ -567,7 +567,9 @@ namespace DevExpress.XtraEditors
         protected override void ShowValue()
         {
             var vals = Convert.ToString(EditValue).Split(Properties.SeparatorChar).Select(s => s.Trim()).Where(s => s != "").ToList();
+            Properties.Items.BeginUpdate();
             foreach (var i in Properties.Items) i.CheckState = vals.Contains(Convert.ToString(i.Value)) ? CheckState.Checked : CheckState.Unchecked;
+            Properties.Items.EndUpdateQuiet();
             if (Box != null) Box.Text = Properties.JoinChecked(true);
         }
         public void SetEditValue(object value) => EditValue = value;
