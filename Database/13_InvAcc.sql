@@ -978,3 +978,51 @@ BEGIN
     RETURN 0
 END
 GO
+-- Products made from @FromDate to @ToDate (goods of @GoodCode, a LIKE pattern) per batch (0/'' without one): the receipts of the product's
+-- batch in the period, the materials delivered for it (GoodRecDlv.prodGoodCode/prodBatchNo/prodBatchYear, less those returned) as its
+-- material cost, its wage and overhead at its standard shares in force, and what its receipts hold now (frmproductpricing).
+CREATE FUNCTION dbo.Ina_fnProductCostingList (@FinancYear nvarchar(4), @FromDate int, @ToDate int, @GoodCode nvarchar(30))
+RETURNS TABLE
+AS
+RETURN
+SELECT P.TempDocNo, P.GoodCode, g.GoodName, P.BatchNo, P.BatchYear, P.Amount,
+    ROUND(M.MatPrice + P.Amount * ISNULL(s.StdWageShare, 0) + P.Amount * ISNULL(s.StdOverShare, 0), 0) AS Price, ROUND(M.MatPrice, 0) AS MatPrice,
+    ROUND(P.Amount * ISNULL(s.StdOverShare, 0), 0) AS OverPrice, ROUND(P.Amount * ISNULL(s.StdWageShare, 0), 0) AS WagePrice, g.CountUnit,
+    P.OldMatPrice, P.OldWagePrice, P.OldOverPrice
+FROM (SELECT GoodCode, ISNULL(BatchNo, 0) AS BatchNo, ISNULL(BatchYear, '') AS BatchYear, SUM(Amount) AS Amount, MAX(AutoDocNo) AS TempDocNo,
+        SUM(ISNULL(MatPrice, 0)) AS OldMatPrice, SUM(ISNULL(WagePrice, 0)) AS OldWagePrice, SUM(ISNULL(OverPrice, 0)) AS OldOverPrice
+    FROM GoodRecDlvV WHERE RDType = 1 AND FinancYear = @FinancYear AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode LIKE @GoodCode AND prodGoodCode IS NULL
+    GROUP BY GoodCode, ISNULL(BatchNo, 0), ISNULL(BatchYear, '')) P
+JOIN (SELECT ProdGoodCode, ISNULL(ProdBatchNo, 0) AS ProdBatchNo, ISNULL(ProdBatchYear, '') AS ProdBatchYear,
+        SUM(CASE RDType WHEN 2 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END) AS MatPrice
+    FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND RDDate BETWEEN @FromDate AND @ToDate AND ProdGoodCode IS NOT NULL
+    GROUP BY ProdGoodCode, ISNULL(ProdBatchNo, 0), ISNULL(ProdBatchYear, '')) M
+    ON M.ProdGoodCode = P.GoodCode AND M.ProdBatchNo = P.BatchNo AND M.ProdBatchYear = P.BatchYear
+JOIN Good g ON g.GoodCode = P.GoodCode
+LEFT JOIN INA_StandardFee s ON s.FinancYear = @FinancYear AND s.GoodCode = P.GoodCode
+GO
+-- Prices the receipts of product @GoodCode's batch made from @FromDate to @ToDate (frmproductpricing) at the costs given: each line takes
+-- its share (by amount) of the material, wage and overhead cost, its price being their sum. @CurDate, @SysCode, @UserCode and the pricing
+-- run @IdCalculate are the caller's.
+CREATE PROCEDURE Ina_spProductCosting @FromDate int, @ToDate int, @GoodCode nvarchar(30), @BatchNo int, @BatchYear nvarchar(4), @MatPrice float,
+    @WagePrice float, @OverPrice float, @CurDate int = NULL, @SysCode smallint = NULL, @UserCode int = NULL, @IdCalculate int = NULL
+AS
+BEGIN
+    DECLARE @Amount float
+    SELECT @Amount = SUM(Amount) FROM GoodRecDlvV WHERE RDType = 1 AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode = @GoodCode
+        AND ISNULL(BatchNo, 0) = @BatchNo AND ISNULL(BatchYear, '') = ISNULL(@BatchYear, '') AND prodGoodCode IS NULL
+    IF ISNULL(@Amount, 0) = 0
+    BEGIN
+        RAISERROR (N'رسيد محصول در اين دوره يافت نشد', 16, 1)
+        RETURN -2
+    END
+    UPDATE GoodRecDlv SET MatPrice = ROUND(@MatPrice * Amount / @Amount, 0), WagePrice = ROUND(@WagePrice * Amount / @Amount, 0),
+        OverPrice = ROUND(@OverPrice * Amount / @Amount, 0)
+    WHERE RD_UID IN (SELECT RD_UID FROM GoodRecDlvV WHERE RDType = 1 AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode = @GoodCode
+        AND ISNULL(BatchNo, 0) = @BatchNo AND ISNULL(BatchYear, '') = ISNULL(@BatchYear, '') AND prodGoodCode IS NULL)
+    UPDATE GoodRecDlv SET Price = MatPrice + WagePrice + OverPrice, Fee = CASE WHEN Amount = 0 THEN 0 ELSE (MatPrice + WagePrice + OverPrice) / Amount END
+    WHERE RD_UID IN (SELECT RD_UID FROM GoodRecDlvV WHERE RDType = 1 AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode = @GoodCode
+        AND ISNULL(BatchNo, 0) = @BatchNo AND ISNULL(BatchYear, '') = ISNULL(@BatchYear, '') AND prodGoodCode IS NULL)
+    RETURN 0
+END
+GO

@@ -102,4 +102,27 @@ Public Class InvAccCosting4Tests
                                          " Delete From GoodRecDlvH Where TypeNo In (1703, 1704, 2106, 2107) Delete From GoodRDType Where RecDlvType In (1703, 1704, 2106, 2107)"))
         End Try
     End Sub
+
+    ' Product 9743-2's batch 1 (3 received in Azar) was made of 4 of 9743-1 delivered for it (400); with its wage 10 and overhead 5 a unit in
+    ' force it costs 445: listed over the year and posted, its receipt takes the costs.
+    <Fact>
+    Public Sub ProductReceiptsArePricedAtTheirMaterialsWageAndOverhead()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9743, 97421)
+                   SQLLib.ExecuteX("Update GoodRecDlv Set BatchNo = 1, BatchYear = N'1405' Where RDType = 1 And RDNo = 97423" &
+                                   " Update GoodRecDlv Set prodGoodCode = N'9743-2', prodBatchNo = 1, prodBatchYear = N'1405' Where RDType = 2 And RDNo = 97422" &
+                                   " Delete From INA_StandardFee Where GoodCode Like N'9743-%'" &
+                                   " Insert Into INA_StandardFee (FinancYear, GoodCode, MatShare, WageShare, OverShare, StdMatShare, StdWageShare, StdOverShare) Values (N'1405', N'9743-2', 100, 10, 5, 100, 10, 5)")
+               End Sub)
+        FromRibbon(Of frmproductpricing)("قيمت گذاري محصول",
+                   Sub(F)
+                       F.mskForm(1).Text = "1405/12/29"
+                       F.cmdAction(1).PerformClick()
+                       Dim G = F.flxDocumentList
+                       Dim R As Integer = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.TextMatrix(I, 1) = "9743-2")
+                       Assert.Equal({"1", "3", "445", "400", "15", "30"}, {G.TextMatrix(R, 3), G.TextMatrix(R, 5), G.TextMatrix(R, 6), G.TextMatrix(R, 7), G.TextMatrix(R, 8), G.TextMatrix(R, 9)})
+                       Assert.Equal({" محاسبه انجام شد "}, InvAccCostingTests.SayingYes(Sub() F.cmdAction(2).PerformClick()).ToArray())
+                   End Sub)
+        Assert.Equal("445/400/30/15", String.Join("/", SQLLib.SelectX("Select Price, MatPrice, WagePrice, OverPrice From GoodRecDlv Where RDType = 1 And RDNo = 97423").Rows(0).ItemArray))
+    End Sub
 End Class
