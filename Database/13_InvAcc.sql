@@ -1026,3 +1026,41 @@ BEGIN
     RETURN 0
 END
 GO
+-- Bills of materials: the amount of each material (MatCode) in one unit of a product (ProdCode); kept by the production system, which
+-- this repository does not hold (frmProductMaterialFix reads it).
+CREATE TABLE BOM (
+    ProdCode nvarchar(30) NOT NULL,
+    MatCode nvarchar(30) NOT NULL,
+    Amount float NOT NULL,
+    PRIMARY KEY (ProdCode, MatCode)
+)
+GO
+-- Fills the caller's #inaStandardGoods (frmProductMaterialFix) with the products of @FinancYear that have a standard rate and a bill of
+-- materials: their material share against the one computed from the bill (each material at its average receipt fee of the year), the
+-- difference and its per cent. @Mode is the caller's 0.
+CREATE PROCEDURE C_FixMatsharesInit @FinancYear nvarchar(4), @Mode smallint = 0
+AS
+BEGIN
+    DELETE FROM #inaStandardGoods
+    INSERT INTO #inaStandardGoods (Checked, ProdCode, ProdName, MatShare, MatShareCompute, Diff, PerMatDiff, FinancYear, StandardFee, WageShare, OverShare, CatCode, CatName)
+    SELECT 0, s.GoodCode, g.GoodName, ISNULL(s.MatShare, 0), b.MatShare, ISNULL(s.MatShare, 0) - b.MatShare,
+        CASE WHEN ISNULL(s.MatShare, 0) = 0 THEN 100 ELSE ROUND((ISNULL(s.MatShare, 0) - b.MatShare) * 100 / s.MatShare, 2) END, @FinancYear,
+        ISNULL(s.MatShare, 0) + ISNULL(s.WageShare, 0) + ISNULL(s.OverShare, 0), s.WageShare, s.OverShare, g.CatCode, c.CatName
+    FROM INA_StandardFee s
+    JOIN (SELECT o.ProdCode, ROUND(SUM(o.Amount * ISNULL(f.Fee, 0)), 2) AS MatShare FROM BOM o
+        LEFT JOIN (SELECT GoodCode, SUM(Price) / SUM(Amount) AS Fee FROM GoodRecDlv WHERE RDType = 1 AND FinancYear = @FinancYear AND Price IS NOT NULL AND Amount <> 0
+            GROUP BY GoodCode) f ON f.GoodCode = o.MatCode
+        GROUP BY o.ProdCode) b ON b.ProdCode = s.GoodCode
+    JOIN Good g ON g.GoodCode = s.GoodCode LEFT JOIN GoodCategory c ON c.CatCode = g.CatCode
+    WHERE s.FinancYear = @FinancYear
+    ORDER BY s.GoodCode
+END
+GO
+-- Corrects the material share of the products ticked in #inaStandardGoods whose difference passes @Tolerence (frmProductMaterialFix): the
+-- share computed from the bill becomes the one entered, dated @EstDate by @userCode (applied as any entered rate: frmUpdateStandardFee mode 1).
+CREATE PROCEDURE C_FixMatShares @FinancYear nvarchar(4), @Tolerence float = 0.1, @EstDate int = NULL, @userCode int = NULL
+AS
+UPDATE INA_StandardFee SET MatShare = (SELECT t.MatShareCompute FROM #inaStandardGoods t WHERE t.ProdCode = INA_StandardFee.GoodCode),
+    actDate = @EstDate, userCode = @userCode
+WHERE FinancYear = @FinancYear AND GoodCode IN (SELECT ProdCode FROM #inaStandardGoods WHERE Checked = 1 AND ABS(Diff) > @Tolerence)
+GO

@@ -125,4 +125,29 @@ Public Class InvAccCosting4Tests
                    End Sub)
         Assert.Equal("445/400/30/15", String.Join("/", SQLLib.SelectX("Select Price, MatPrice, WagePrice, OverPrice From GoodRecDlv Where RDType = 1 And RDNo = 97423").Rows(0).ItemArray))
     End Sub
+
+    ' Product 9744-1's bill takes 2 of 9744-2 (received at 40): its material share 60 differs from the 80 computed; ticked (space key) and
+    ' corrected, its entered share is 80 and the list shows no difference.
+    <Fact>
+    Public Sub MaterialShareOfAProductIsCorrectedFromItsBill()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9744, 97431)
+                   SQLLib.ExecuteX("Delete From INA_StandardFee Where GoodCode Like N'9744-%' Delete From BOM Where ProdCode = N'9744-1'" &
+                                   " Insert Into BOM (ProdCode, MatCode, Amount) Values (N'9744-1', N'9744-2', 2)" &
+                                   " Insert Into INA_StandardFee (FinancYear, GoodCode, MatShare, WageShare, OverShare, StdMatShare, StdWageShare, StdOverShare) Values (N'1405', N'9744-1', 60, 30, 10, 60, 30, 10)")
+               End Sub)
+        FromRibbon(Of frmProductMaterialFix)("محاسبه سهم مواد نرخ استاندارد مواد",
+                   Sub(F)
+                       Dim G = F.FlxProduct
+                       Dim Row = Function() Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.TextMatrix(I, 2) = "9744-1")
+                       F.cmdRefresh.PerformClick()
+                       Assert.Equal({"60", "80", "-20"}, {G.TextMatrix(Row(), 4), G.TextMatrix(Row(), 5), G.TextMatrix(Row(), 6)})
+                       G.Select(Row(), 1)
+                       Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                       Assert.True(F.cmdCalc.Enabled)
+                       InvAccCostingTests.SayingYes(Sub() F.cmdCalc.PerformClick())
+                       Assert.Equal({"80", "0"}, {G.TextMatrix(Row(), 4), G.TextMatrix(Row(), 6)})
+                   End Sub)
+        Assert.Equal(80.0, CDbl(TestDb.Scalar("Select MatShare From INA_StandardFee Where GoodCode = N'9744-1'")))
+    End Sub
 End Class
