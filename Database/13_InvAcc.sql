@@ -1064,3 +1064,134 @@ UPDATE INA_StandardFee SET MatShare = (SELECT t.MatShareCompute FROM #inaStandar
     actDate = @EstDate, userCode = @userCode
 WHERE FinancYear = @FinancYear AND GoodCode IN (SELECT ProdCode FROM #inaStandardGoods WHERE Checked = 1 AND ABS(Diff) > @Tolerence)
 GO
+-- Price circulars (008 frmCircularPrice): DocFlag 1 once the circular's adjustments are posted (frmTadilDoc).
+IF COL_LENGTH('GoodPriceTypeH', 'DocFlag') IS NULL ALTER TABLE GoodPriceTypeH ADD DocFlag smallint NOT NULL DEFAULT 0
+GO
+-- The digits of a text as a number (frmTadilDoc reads the circular's number from an adjustment's description); Null without any.
+CREATE FUNCTION dbo.ExtractInteger (@Text nvarchar(4000))
+RETURNS bigint
+AS
+BEGIN
+    DECLARE @i int, @Digits nvarchar(4000), @c nchar(1)
+    SET @i = 1
+    SET @Digits = N''
+    WHILE @i <= LEN(@Text)
+    BEGIN
+        SET @c = SUBSTRING(@Text, @i, 1)
+        IF @c BETWEEN N'0' AND N'9' SET @Digits = @Digits + @c
+        SET @i = @i + 1
+    END
+    IF @Digits = N'' RETURN NULL
+    RETURN CAST(@Digits AS bigint)
+END
+GO
+-- Deletes the adjustment receipts/deliveries (types 1118, 1611) of price circular @PId with their vouchers (frmTadilDoc, frmTadilDocClosing).
+CREATE PROCEDURE I_spDRTadilDel @PId int
+AS
+BEGIN
+    DECLARE @Id int, @Doc int, @Year nvarchar(4), @RDType smallint, @Inv int, @No int
+    SELECT @Id = MIN(idRD) FROM GoodRecDlvH WHERE TypeNo IN (1118, 1611) AND Description LIKE N'%' + N' بخشنامه شماره ' + CAST(@PId AS nvarchar(7)) + N' به%'
+    WHILE @Id IS NOT NULL
+    BEGIN
+        SELECT @Doc = idEstDoc, @Year = FinancYear, @RDType = RDType, @Inv = InvCode, @No = RDNo FROM GoodRecDlvH WHERE idRD = @Id
+        IF @Doc IS NOT NULL EXEC INA_spDeleteDocWithIdRD @Doc
+        EXEC I_spDeleteRecDlv @Year, @RDType, @Inv, @No
+        SELECT @Id = MIN(idRD) FROM GoodRecDlvH WHERE TypeNo IN (1118, 1611) AND Description LIKE N'%' + N' بخشنامه شماره ' + CAST(@PId AS nvarchar(7)) + N' به%'
+    END
+    RETURN 0
+END
+GO
+-- Rial adjustments of one warehouse at @Date (#Tadil: its goods with the value they should have): a receipt of type 1118 raises the
+-- goods whose value is short, a delivery of type 1611 lowers the others, lines without amount; with their warehouse vouchers.
+CREATE PROCEDURE I_spDRTadilPost @FinancYear nvarchar(4), @Inv int, @Date int, @Desc nvarchar(200), @SysCode smallint, @UserCode int
+AS
+BEGIN
+    DECLARE @RDType smallint, @Type smallint, @No int, @Id int
+    SET @RDType = 1
+    WHILE @RDType <= 2
+    BEGIN
+        SET @Type = CASE @RDType WHEN 1 THEN 1118 ELSE 1611 END
+        IF EXISTS (SELECT 1 FROM #Tadil WHERE InvCode = @Inv AND ROUND(CASE @RDType WHEN 1 THEN NewPrice - Price ELSE Price - NewPrice END, 0) > 0)
+        BEGIN
+            SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = @RDType AND FinancYear = @FinancYear AND InvCode = @Inv
+            INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, UserCode)
+            VALUES (@RDType, @FinancYear, @Inv, @No, @Type, @Date, dbo.NtoD(@Date), @Desc, @UserCode)
+            SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = @RDType AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @No
+            INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price)
+            SELECT @Id, @RDType, @FinancYear, @Inv, @No, GoodCode, 0, 0, ROUND(CASE @RDType WHEN 1 THEN NewPrice - Price ELSE Price - NewPrice END, 0)
+            FROM #Tadil WHERE InvCode = @Inv AND ROUND(CASE @RDType WHEN 1 THEN NewPrice - Price ELSE Price - NewPrice END, 0) > 0 ORDER BY GoodCode
+            EXEC INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @Id
+        END
+        SET @RDType = @RDType + 1
+    END
+END
+GO
+-- Posts the adjustments of price circular @PId (frmTadilDoc): in each warehouse of @InvList ("1,2"; empty or Null: each), the stock of
+-- each good of the circular on the day before it comes in force is valued again at its new buying fee (Pfprice), the difference posted
+-- on that day as a rial adjustment (I_spDRTadilPost) whose description names the circular; an earlier posting of it is replaced.
+-- @AllFlag 0 (consignment only, a developer's choice) is not told apart here. Refuses an unknown circular or adjustment types not defined.
+CREATE PROCEDURE I_spDRTadilInsert @PId int, @SysCode smallint, @UserCode int, @AllFlag smallint = 1, @InvList nvarchar(4000) = NULL
+AS
+BEGIN
+    DECLARE @From int, @Year nvarchar(4), @Desc nvarchar(200), @Inv int
+    SELECT @From = h.FromDate, @Desc = N'تعديل' + N' بخشنامه شماره ' + CAST(@PId AS nvarchar(7)) + N' به تاریخ ' + ISNULL(dbo.NtoD(h.InDate), N'') + N' ' + ISNULL(h.Pref, N'')
+    FROM GoodPriceTypeH h WHERE h.PId = @PId
+    SELECT @Year = FinancYear FROM A_FinancYearInf WHERE @From BETWEEN StartDate AND EndDate
+    IF @From IS NULL OR @Year IS NULL
+    BEGIN
+        RAISERROR (N'بخشنامه در سال مالي يافت نشد', 16, 1)
+        RETURN -1
+    END
+    IF NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = 1118) OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 2 AND RecDlvType = 1611)
+    BEGIN
+        RAISERROR (N'نوع رسيد و تحويل تعديل بخشنامه تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    EXEC I_spDRTadilDel @PId
+    CREATE TABLE #Tadil (InvCode int, GoodCode nvarchar(30), Price float, NewPrice float)
+    INSERT INTO #Tadil (InvCode, GoodCode, Price, NewPrice)
+    SELECT v.InvCode, v.GoodCode, SUM(CASE v.RDType WHEN 1 THEN ISNULL(v.Price, 0) ELSE -ISNULL(v.Price, 0) END),
+        SUM(CASE v.RDType WHEN 1 THEN v.Amount ELSE -v.Amount END) * MAX(p.Pfprice)
+    FROM GoodRecDlvV v JOIN GoodPriceType p ON p.PId = @PId AND p.GoodCode = v.GoodCode AND p.Pfprice IS NOT NULL
+    WHERE v.FinancYear = @Year AND v.RDDate < @From
+        AND (ISNULL(@InvList, '') = '' OR ',' + REPLACE(@InvList, ' ', '') + ',' LIKE '%,' + CAST(v.InvCode AS nvarchar(10)) + ',%')
+    GROUP BY v.InvCode, v.GoodCode
+    HAVING SUM(CASE v.RDType WHEN 1 THEN v.Amount ELSE -v.Amount END) > 0
+    SELECT @Inv = MIN(InvCode) FROM #Tadil
+    WHILE @Inv IS NOT NULL
+    BEGIN
+        EXEC I_spDRTadilPost @Year, @Inv, @From, @Desc, @SysCode, @UserCode
+        SELECT @Inv = MIN(InvCode) FROM #Tadil WHERE InvCode > @Inv
+    END
+    RETURN 0
+END
+GO
+-- Year-end rial adjustments (frmTadilDoc): in each warehouse of @InvList, a good with no stock left at @ToDate but a value left over from
+-- its pricing is brought to nothing by a rial adjustment on that day (I_spDRTadilPost). Refuses adjustment types not defined.
+CREATE PROCEDURE I_spDRTadilEndYearInsert @ToDate int, @SysCode smallint, @UserCode int, @InvList nvarchar(4000) = NULL
+AS
+BEGIN
+    DECLARE @Year nvarchar(4), @Inv int
+    SELECT @Year = FinancYear FROM A_FinancYearInf WHERE @ToDate BETWEEN StartDate AND EndDate
+    IF @Year IS NULL OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = 1118) OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 2 AND RecDlvType = 1611)
+    BEGIN
+        RAISERROR (N'نوع رسيد و تحويل تعديل بخشنامه تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #Tadil (InvCode int, GoodCode nvarchar(30), Price float, NewPrice float)
+    INSERT INTO #Tadil (InvCode, GoodCode, Price, NewPrice)
+    SELECT InvCode, GoodCode, SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END), 0
+    FROM GoodRecDlvV
+    WHERE FinancYear = @Year AND RDDate <= @ToDate
+        AND (ISNULL(@InvList, '') = '' OR ',' + REPLACE(@InvList, ' ', '') + ',' LIKE '%,' + CAST(InvCode AS nvarchar(10)) + ',%')
+    GROUP BY InvCode, GoodCode
+    HAVING SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END) = 0 AND ROUND(SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END), 0) <> 0
+    SELECT @Inv = MIN(InvCode) FROM #Tadil
+    WHILE @Inv IS NOT NULL
+    BEGIN
+        EXEC I_spDRTadilPost @Year, @Inv, @ToDate, N'تعديل ريالي پايان سال', @SysCode, @UserCode
+        SELECT @Inv = MIN(InvCode) FROM #Tadil WHERE InvCode > @Inv
+    END
+    RETURN 0
+END
+GO

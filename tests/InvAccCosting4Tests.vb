@@ -150,4 +150,58 @@ Public Class InvAccCosting4Tests
                    End Sub)
         Assert.Equal(80.0, CDbl(TestDb.Scalar("Select MatShare From INA_StandardFee Where GoodCode = N'9744-1'")))
     End Sub
+
+    ' Circular 9745 puts 9745-1's buying fee at 120 from Azar 20th: its 6 in stock (worth 600) are raised to 720 by an adjustment receipt
+    ' of 120 with its voucher, and the circular is marked posted; posted again it is replaced, not doubled. At the year's end, 9745-2 (none
+    ' left, 10 of value left over) is brought to nothing by an adjustment delivery of 10.
+    <Fact>
+    Public Sub PriceCircularAdjustsTheStockValueAndTheYearEndClearsWhatIsLeft()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9745, 97451)
+                   SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (1118, 1611) Delete From GoodPriceType Where PId = 9745 Delete From GoodPriceTypeH Where PId = 9745" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 1118, N'رسيد تعديل بخشنامه', 7)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1611, N'تحويل تعديل بخشنامه', 7)" &
+                                   " Insert Into GoodPriceTypeH (PId, InDate, FromDate, ToDate, Pref) Values (9745, " & DateConvert.DtoN("1405/09/19") & ", " & DateConvert.DtoN("1405/09/20") & ", " & DateConvert.DtoN("1405/12/29") & ", N'آزمون')" &
+                                   " Insert Into GoodPriceType (PId, GoodCode, Pfprice) Values (9745, N'9745-1', 120)" &
+                                   " Update GoodRecDlv Set Fee = 10, Price = 30 Where RDType = 1 And RDNo = 97453" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (2, N'1405', 1, 97453, 201, " & DateConvert.DtoN("1405/09/25") & ", N'1405/09/25')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, 2, N'1405', 1, 97453, N'9745-2', 8, 27.5, 220 From GoodRecDlvH Where RDType = 2 And RDNo = 97453")
+               End Sub)
+        Dim Adjusted As Func(Of String) = Function() String.Join(" ", SQLLib.SelectX("Select H.TypeNo, H.StrDate, D.GoodCode, D.Amount, D.Price, Case When H.idEstDoc Is Null Then 0 Else 1 End From GoodRecDlvH H Join GoodRecDlv D On D.idRD = H.idRD Where H.TypeNo In (1118, 1611) And D.GoodCode Like N'9745-%' Order By H.TypeNo").Rows.Cast(Of DataRow).Select(Function(R) String.Join("/", R.ItemArray)))
+        Dim Posted As Action(Of frmTadilDoc) = Sub(F)
+                                                   InvAccCostingTests.SayingYes(Sub()
+                                                                                    F.CmdDelAndSave.PerformClick()
+                                                                                    Do While F.BackgroundWorker1.IsBusy
+                                                                                        Application.DoEvents()
+                                                                                    Loop
+                                                                                    Application.DoEvents()
+                                                                                End Sub)
+                                               End Sub
+        Try
+            FromRibbon(Of frmTadilDoc)("تعدیل بخشنامه",
+                       Sub(F)
+                           F.txtDocF.Text = "9745"
+                           F.txtDocTo.Text = "9745"
+                           F.CmdRet.PerformClick()
+                           Assert.Equal({"9745", "True", "False"}, {F.fglist.TextMatrix(1, 3), F.fglist.TextMatrix(1, 1), F.fglist.TextMatrix(1, 2)})
+                           Posted(F)
+                           Assert.Equal({"True", ""}, {F.fglist.TextMatrix(1, 2), F.fglist.TextMatrix(1, 8)})
+                           Assert.Equal("1118/1405/09/20/9745-1/0/120/1", Adjusted())
+                           Assert.Equal(1, CInt(TestDb.Scalar("Select DocFlag From GoodPriceTypeH Where PId = 9745")))
+                           F.CmdRet.PerformClick()
+                           Assert.Equal("False", F.fglist.TextMatrix(1, 1))
+                           Ctl(Of CheckBox)(F, "ChkAll").Checked = True
+                           Posted(F)
+                           Assert.Equal("1118/1405/09/20/9745-1/0/120/1", Adjusted())
+                           F.TxtTdate.Text = "1405/12/29"
+                           Assert.Equal({"عمليات انجام شد "}, InvAccCostingTests.SayingYes(Sub() F.cmdTadilEndYear.PerformClick()).ToArray())
+                       End Sub)
+            Assert.Equal("1118/1405/09/20/9745-1/0/120/1 1611/1405/12/29/9745-2/0/10/1", Adjusted())
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("I_spDRTadilDel 9745 Declare @I int Select @I = Min(idEstDoc) From GoodRecDlvH Where TypeNo In (1118, 1611)" &
+                                         " While @I Is Not Null Begin Exec INA_spDeleteDocWithIdRD @I Select @I = Min(idEstDoc) From GoodRecDlvH Where TypeNo In (1118, 1611) End" &
+                                         " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where TypeNo In (1118, 1611)) Delete From GoodRecDlvH Where TypeNo In (1118, 1611)" &
+                                         " Delete From GoodRDType Where RecDlvType In (1118, 1611) Delete From GoodPriceType Where PId = 9745 Delete From GoodPriceTypeH Where PId = 9745"))
+        End Try
+    End Sub
 End Class
