@@ -1129,7 +1129,8 @@ GO
 -- Posts the adjustments of price circular @PId (frmTadilDoc): in each warehouse of @InvList ("1,2"; empty or Null: each), the stock of
 -- each good of the circular on the day before it comes in force is valued again at its new buying fee (Pfprice), the difference posted
 -- on that day as a rial adjustment (I_spDRTadilPost) whose description names the circular; an earlier posting of it is replaced.
--- @AllFlag 0 (consignment only, a developer's choice) is not told apart here. Refuses an unknown circular or adjustment types not defined.
+-- @AllFlag: the screen sends 0 (consignment goods only) unless a developer unticks it; consignment batches are not told apart in this
+-- database (INA_fnAmani is not written), so each good of the circular is adjusted. Refuses an unknown circular or adjustment types not defined.
 CREATE PROCEDURE I_spDRTadilInsert @PId int, @SysCode smallint, @UserCode int, @AllFlag smallint = 1, @InvList nvarchar(4000) = NULL
 AS
 BEGIN
