@@ -168,14 +168,18 @@ Public Class InvAccCosting4Tests
                                    " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, 2, N'1405', 1, 97453, N'9745-2', 8, 27.5, 220 From GoodRecDlvH Where RDType = 2 And RDNo = 97453")
                End Sub)
         Dim Adjusted As Func(Of String) = Function() String.Join(" ", SQLLib.SelectX("Select H.TypeNo, H.StrDate, D.GoodCode, D.Amount, D.Price, Case When H.idEstDoc Is Null Then 0 Else 1 End From GoodRecDlvH H Join GoodRecDlv D On D.idRD = H.idRD Where H.TypeNo In (1118, 1611) And D.GoodCode Like N'9745-%' Order By H.TypeNo").Rows.Cast(Of DataRow).Select(Function(R) String.Join("/", R.ItemArray)))
+        ' Posts the ticked circulars and waits for the background work; its closing message (shown on the worker's thread) is closed on that thread.
         Dim Posted As Action(Of frmTadilDoc) = Sub(F)
-                                                   InvAccCostingTests.SayingYes(Sub()
-                                                                                    F.CmdDelAndSave.PerformClick()
-                                                                                    Do While F.BackgroundWorker1.IsBusy
-                                                                                        Application.DoEvents()
-                                                                                    Loop
-                                                                                    Application.DoEvents()
-                                                                                End Sub)
+                                                   Dim Seen As New HashSet(Of Form)
+                                                   F.CmdDelAndSave.PerformClick()
+                                                   Do While F.BackgroundWorker1.IsBusy
+                                                       For Each B As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                           If B.GetType.Name.Contains("MessageBox") AndAlso B.IsHandleCreated AndAlso Seen.Add(B) Then B.BeginInvoke(New MethodInvoker(AddressOf B.Close))
+                                                       Next
+                                                       Application.DoEvents()
+                                                       Threading.Thread.Sleep(50)
+                                                   Loop
+                                                   Application.DoEvents()
                                                End Sub
         Try
             FromRibbon(Of frmTadilDoc)("تعدیل بخشنامه",
