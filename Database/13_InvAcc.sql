@@ -802,3 +802,428 @@ BEGIN
     ORDER BY g.GoodCode, h.InvCode
 END
 GO
+-- 013 costing: consignment to final, in-transit difference, product costing, material shares, adjustments
+-- Suppliers of consignment goods: the groups under group 416 (frmConvertDocAtoG, frmTamin, FrmGRDBLoadFrom), each with its detail account in Capacity.
+IF NOT EXISTS (SELECT 1 FROM GoodGroup WHERE GID = 416)
+BEGIN
+    SET IDENTITY_INSERT GoodGroup ON
+    INSERT INTO GoodGroup (GID, GName, PGId) VALUES (416, N'تامين كنندگان امانی', 0)
+    SET IDENTITY_INSERT GoodGroup OFF
+END
+GO
+-- Value added tax and levy per cent of a financial year (frmConvertDocAtoG reads them for the goods marked Standard).
+CREATE TABLE A_MaliatArzeshAfzode (
+    FinancYear nvarchar(4) NOT NULL PRIMARY KEY,
+    MaliatPer float NOT NULL DEFAULT 0,
+    AvarezPer float NOT NULL DEFAULT 0
+)
+GO
+INSERT INTO A_MaliatArzeshAfzode (FinancYear, MaliatPer, AvarezPer) VALUES (N'1405', 9, 1)
+GO
+-- The monthly draft of a supplier's consignment goods sold, turned into a final purchase (frmConvertDocAtoG); TempDocNo: its voucher.
+CREATE TABLE I_AmaniToGhati (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    FinancYear nvarchar(4) NOT NULL,
+    Month int NOT NULL,
+    GID int NOT NULL,
+    GoodCode nvarchar(30) NOT NULL,
+    PSaleAmount float NULL, PSaleFee float NULL, PSalePrice float NULL,
+    PSaleRedOtherPrice float NULL, PSaleRedGoalPrice float NULL, PSaleRedPrice float NULL,
+    PJayezeAmount float NULL, PJayezeFee float NULL, PJayezePrice float NULL,
+    PSalePriceTax float NULL, PPricePure float NULL, PPriceGoal float NULL, RedAfter float NULL,
+    TempDocNo int NULL,
+    EslahiPrice float NULL, EslahiTax float NULL
+)
+GO
+-- The draft of supplier group @GId for month @Month of @FinancYear: its saved rows (SaveState 1, Id), else one new row (Flag ADD) per good
+-- of the group delivered in the month, with the amount delivered at the fee of its last receipt up to the month's end (@SaleType 0:
+-- consignment) or at its sale fee (1: sell-through), and the goal @Goal.
+CREATE PROCEDURE I_spDRAmaniToGhatiViewFinal @GId int, @FinancYear nvarchar(4), @Month int, @SaleType int = 0, @Goal float = 0
+AS
+BEGIN
+    DECLARE @GName nvarchar(200)
+    SELECT @GName = ISNULL(D.DetailAccDesc, G.GName) FROM GoodGroup G LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = G.Capacity WHERE G.GID = @GId
+    IF EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month)
+        SELECT 1 AS SaveState, A.FinancYear, A.Month, @GName AS GName, A.GoodCode, G.GoodName, ISNULL(A.PSaleAmount, 0) AS PSaleAmount,
+            ISNULL(A.PSaleFee, 0) AS PSaleFee, ISNULL(A.PSalePrice, 0) AS PSalePrice, ISNULL(A.PSaleRedGoalPrice, 0) AS PSaleRedGoalPrice,
+            ISNULL(A.PSaleRedOtherPrice, 0) AS PSaleRedOtherPrice, ISNULL(A.PSaleRedPrice, 0) AS PSaleRedPrice, ISNULL(A.PJayezeAmount, 0) AS PJayezeAmount,
+            ISNULL(A.PJayezeFee, 0) AS PJayezeFee, ISNULL(A.PJayezePrice, 0) AS PJayezePrice,
+            ISNULL(A.PSaleRedOtherPrice, 0) + ISNULL(A.PSaleRedGoalPrice, 0) + ISNULL(A.PSaleRedPrice, 0) + ISNULL(A.PJayezePrice, 0) AS PJayezeGoodKol,
+            ISNULL(A.RedAfter, 0) AS RedAfter, ISNULL(A.PSalePriceTax, 0) AS PSalePriceTax, ISNULL(A.PPricePure, 0) AS PPricePure, ISNULL(A.PPriceGoal, 0) AS PPriceGoal,
+            A.TempDocNo, ISNULL(A.EslahiPrice, 0) AS EslahiPrice,
+            CASE WHEN ISNULL(A.PSaleAmount, 0) = 0 THEN 0 ELSE ROUND(ISNULL(A.EslahiPrice, 0) / A.PSaleAmount, 3) END AS EslahiFee,
+            ISNULL(A.EslahiPrice, 0) - ISNULL(A.PSalePrice, 0) AS EslahiDiffPrice, ISNULL(A.EslahiTax, 0) AS EslahiTax,
+            ISNULL(A.EslahiPrice, 0) + ISNULL(A.EslahiTax, 0) AS EslahiPure, A.GID AS GId, A.Id, N'NOEDIT' AS Flag
+        FROM I_AmaniToGhati A JOIN Good G ON G.GoodCode = A.GoodCode
+        WHERE A.GID = @GId AND A.FinancYear = @FinancYear AND A.Month = @Month ORDER BY A.GoodCode
+    ELSE
+        SELECT 0 AS SaveState, @FinancYear AS FinancYear, @Month AS Month, @GName AS GName, S.GoodCode, S.GoodName, S.Amount AS PSaleAmount, S.Fee AS PSaleFee,
+            ROUND(S.Amount * S.Fee, 0) AS PSalePrice, 0 AS PSaleRedGoalPrice, 0 AS PSaleRedOtherPrice, 0 AS PSaleRedPrice, 0 AS PJayezeAmount,
+            0 AS PJayezeFee, 0 AS PJayezePrice, 0 AS PJayezeGoodKol, 0 AS RedAfter, 0 AS PSalePriceTax, ROUND(S.Amount * S.Fee, 0) AS PPricePure,
+            ISNULL(@Goal, 0) AS PPriceGoal, NULL AS TempDocNo, 0 AS EslahiPrice, 0 AS EslahiFee, 0 AS EslahiDiffPrice, 0 AS EslahiTax, 0 AS EslahiPure,
+            @GId AS GId, NULL AS Id, N'ADD' AS Flag
+        FROM (SELECT V.GoodCode, V.GoodName, SUM(V.Amount) AS Amount,
+                CASE WHEN @SaleType = 1 THEN ISNULL(MAX(G.SaleFee), 0)
+                    ELSE ISNULL((SELECT TOP 1 R.Fee FROM GoodRecDlvV R WHERE R.RDType = 1 AND R.FinancYear = @FinancYear AND R.GoodCode = V.GoodCode
+                        AND R.RDMonth <= @Month AND R.Fee IS NOT NULL ORDER BY R.RDDate DESC, R.RD_UID DESC), 0) END AS Fee
+            FROM GoodRecDlvV V JOIN Good G ON G.GoodCode = V.GoodCode
+            WHERE V.RDType = 2 AND V.FinancYear = @FinancYear AND V.RDMonth = @Month AND G.GID = @GId
+            GROUP BY V.GoodCode, V.GoodName) S
+        ORDER BY S.GoodCode
+END
+GO
+-- Issues the voucher of the saved draft of supplier group @GId for the month (frmConvertDocAtoG), dated the month's last day: per category of
+-- its goods, the stock account (GoodCategory.AstCode) is debited with the price less reductions and corrections, the value added tax
+-- account (Z_Config.TaxAst) with the tax, and the category's counter account (DivAstCode) with the supplier's detail account credited
+-- with the whole; @AutoFlag is the voucher's. Refuses a draft not saved, one that has its voucher, missing accounts.
+CREATE PROCEDURE I_spDRAmaniToGhatiInsertnew @GId int, @FinancYear nvarchar(4), @Month int, @SysCode smallint, @UserCode int, @AutoFlag smallint = 1
+AS
+BEGIN
+    DECLARE @Err nvarchar(250), @Date int, @Temp int, @idAutoDoc int, @Detail int, @Desc nvarchar(500), @TaxAst int
+    SET @FinancYear = LTRIM(RTRIM(@FinancYear))
+    SELECT @Detail = G.Capacity, @Desc = N'تبديل امانی به قطعی ' + ISNULL(D.DetailAccDesc, G.GName) + N' ماه ' + CAST(@Month AS nvarchar(2))
+    FROM GoodGroup G LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = G.Capacity WHERE G.GID = @GId
+    SELECT @TaxAst = NULLIF(TaxAst, 0) FROM Z_Config
+    IF NOT EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month) SET @Err = N'اطلاعات هنوز ثبت موقت نشده است'
+    ELSE IF EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month AND TempDocNo IS NOT NULL) SET @Err = N'سند اين ماه قبلا صادر شده است'
+    ELSE IF EXISTS (SELECT 1 FROM I_AmaniToGhati A JOIN Good G ON G.GoodCode = A.GoodCode LEFT JOIN GoodCategory C ON C.CatCode = G.CatCode
+        WHERE A.GID = @GId AND A.FinancYear = @FinancYear AND A.Month = @Month AND (C.AstCode IS NULL OR C.DivAstCode IS NULL)) SET @Err = N'حسابهاي طبقه كالا تعريف نشده است'
+    ELSE IF @TaxAst IS NULL AND EXISTS (SELECT 1 FROM I_AmaniToGhati WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month
+        AND ISNULL(PSalePriceTax, 0) + ISNULL(EslahiTax, 0) <> 0) SET @Err = N'حساب ماليات ارزش افزوده تعريف نشده است'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    IF @Month = 12 SELECT @Date = EndDate FROM A_FinancYearInf WHERE FinancYear = @FinancYear
+    ELSE SET @Date = dbo.DtoN(@FinancYear + N'/' + RIGHT(N'0' + CAST(@Month + 1 AS nvarchar(2)), 2) + N'/01') - 1
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+    VALUES (@FinancYear, @Temp, @Desc, @Date, dbo.NtoD(@Date), @AutoFlag, ISNULL(@SysCode, 3), @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@Date, @UserCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+    CREATE TABLE #Cat (AstCode int, DivAstCode int, CatName nvarchar(200), Net float, Tax float)
+    INSERT INTO #Cat (AstCode, DivAstCode, CatName, Net, Tax)
+    SELECT C.AstCode, C.DivAstCode, C.CatName, ROUND(SUM(ISNULL(A.PPricePure, 0) - ISNULL(A.PSalePriceTax, 0) + ISNULL(A.EslahiPrice, 0)), 0),
+        ROUND(SUM(ISNULL(A.PSalePriceTax, 0) + ISNULL(A.EslahiTax, 0)), 0)
+    FROM I_AmaniToGhati A JOIN Good G ON G.GoodCode = A.GoodCode JOIN GoodCategory C ON C.CatCode = G.CatCode
+    WHERE A.GID = @GId AND A.FinancYear = @FinancYear AND A.Month = @Month
+    GROUP BY C.AstCode, C.DivAstCode, C.CatName
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, T.TotalAccCode, C.AstCode, @Desc + N' - ' + C.CatName, C.Net, 0
+    FROM #Cat C LEFT JOIN A_AstAccIdent T ON T.AstAccCode = C.AstCode WHERE C.Net <> 0
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, T.TotalAccCode, @TaxAst, @Desc, SUM(C.Tax), 0
+    FROM #Cat C LEFT JOIN A_AstAccIdent T ON T.AstAccCode = @TaxAst GROUP BY T.TotalAccCode HAVING SUM(C.Tax) <> 0
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, T.TotalAccCode, C.DivAstCode, @Detail, @Desc + N' - ' + C.CatName, 0, C.Net + C.Tax
+    FROM #Cat C LEFT JOIN A_AstAccIdent T ON T.AstAccCode = C.DivAstCode WHERE C.Net + C.Tax <> 0
+    UPDATE I_AmaniToGhati SET TempDocNo = @Temp WHERE GID = @GId AND FinancYear = @FinancYear AND Month = @Month
+    RETURN 0
+END
+GO
+-- Lines of deliveries of type @SourceType (Null: of each type a receipt type other than a transfer is based on) of @FinancYear up to @ToDate
+-- still in transit: the amount the receipts based on them have not taken.
+CREATE FUNCTION dbo.Ina_fnBeineRahi (@FinancYear nvarchar(4), @ToDate int, @SourceType smallint)
+RETURNS TABLE
+AS
+RETURN
+SELECT d.RD_UID, d.idRD, d.InvCode, d.GoodCode, d.BatchNo, d.BatchYear, d.Amount - ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) AS Remain,
+    CASE WHEN d.Amount = 0 THEN 0 ELSE ISNULL(d.Price, 0) / d.Amount END AS Fee
+FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+WHERE h.RDType = 2 AND h.FinancYear = @FinancYear AND h.RDDate <= @ToDate AND (h.TypeNo = @SourceType OR @SourceType IS NULL AND h.TypeNo IN
+        (SELECT BaseTypeNo FROM GoodRDType WHERE RDType = 1 AND BaseTypeClass = 2 AND ISNULL(RDClassCode, 0) <> 6))
+    AND d.Amount - ISNULL((SELECT SUM(c.Amount) FROM GoodRecDlv c WHERE c.idBaseRD = d.RD_UID), 0) > 0
+GO
+-- Year-end in-transit difference (frmDocBeineRahi): for each warehouse, the lines of deliveries of type @SourceType (class @SourceRDType)
+-- still in transit at @ToDate come back by an adjustment receipt of type @RecType based on them (which closes them) and leave again by an
+-- adjustment delivery of type @DlvType, both dated @ToDate at the delivered fee; with @DocFlag 1 both get their warehouse vouchers.
+-- @Mode and @OpCode are the caller's fixed 0 and 150000 and change nothing. Refuses a date outside the year, missing types, nothing in transit.
+CREATE PROCEDURE Ina_spCloseBeineRahi @FinancYear nvarchar(4), @ToDate int, @SysCode smallint, @UserCode int, @Mode smallint, @SourceType smallint,
+    @SourceRDType smallint, @RecType smallint, @DlvType smallint, @DocFlag smallint = 1, @OpCode int = NULL
+AS
+BEGIN
+    DECLARE @Err nvarchar(250), @Inv smallint, @No int, @Id int
+    IF NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = @FinancYear AND @ToDate BETWEEN StartDate AND EndDate) SET @Err = N'تاريخ سند در سال مالي نيست'
+    ELSE IF NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = @RecType) OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 2 AND RecDlvType = @DlvType)
+        SET @Err = N'نوع رسيد و حواله تعديل تعريف نشده است'
+    ELSE IF NOT EXISTS (SELECT 1 FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, @SourceType)) SET @Err = N'كالاي بين راهي وجود ندارد'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #T (RD_UID int, InvCode smallint, GoodCode nvarchar(30), BatchNo int, BatchYear nvarchar(4), Remain float, Fee float)
+    INSERT INTO #T SELECT RD_UID, InvCode, GoodCode, BatchNo, BatchYear, Remain, Fee FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, @SourceType)
+    SELECT @Inv = MIN(InvCode) FROM #T
+    WHILE @Inv IS NOT NULL
+    BEGIN
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @FinancYear AND InvCode = @Inv
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, UserCode)
+        VALUES (1, @FinancYear, @Inv, @No, @RecType, @ToDate, dbo.NtoD(@ToDate), N'رسيد تعديل بين راهي', @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 1 AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price, BatchNo, BatchYear, idBaseRD)
+        SELECT @Id, 1, @FinancYear, @Inv, @No, GoodCode, Remain, Fee, ROUND(Remain * Fee, 0), BatchNo, BatchYear, RD_UID FROM #T WHERE InvCode = @Inv ORDER BY RD_UID
+        IF @DocFlag = 1 EXEC INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @Id
+        SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv
+        INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, UserCode)
+        VALUES (2, @FinancYear, @Inv, @No, @DlvType, @ToDate, dbo.NtoD(@ToDate), N'حواله تعديل بين راهي', @UserCode)
+        SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = 2 AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @No
+        INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price, BatchNo, BatchYear)
+        SELECT @Id, 2, @FinancYear, @Inv, @No, GoodCode, Remain, Fee, ROUND(Remain * Fee, 0), BatchNo, BatchYear FROM #T WHERE InvCode = @Inv ORDER BY RD_UID
+        IF @DocFlag = 1 EXEC INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @Id
+        SELECT @Inv = MIN(InvCode) FROM #T WHERE InvCode > @Inv
+    END
+    RETURN 0
+END
+GO
+-- The in-transit difference without receipt and delivery (frmDocBeineRahi): one voucher dated @ToDate bringing the value of every line
+-- still in transit back to stock, per category its stock account (AstCode) against its counter account (DivAstCode). Refuses as above.
+CREATE PROCEDURE Ina_spCloseBeineRahi_NoRecDlv @FinancYear nvarchar(4), @ToDate int, @SysCode smallint, @UserCode int, @Mode smallint = 0, @OpCode int = NULL
+AS
+BEGIN
+    DECLARE @Err nvarchar(250), @Temp int, @idAutoDoc int, @Desc nvarchar(200)
+    SET @Desc = N'سند اختلاف بين راهي انبار'
+    IF NOT EXISTS (SELECT 1 FROM A_FinancYearInf WHERE FinancYear = @FinancYear AND @ToDate BETWEEN StartDate AND EndDate) SET @Err = N'تاريخ سند در سال مالي نيست'
+    ELSE IF NOT EXISTS (SELECT 1 FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL)) SET @Err = N'كالاي بين راهي وجود ندارد'
+    ELSE IF EXISTS (SELECT 1 FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL) T JOIN Good g ON g.GoodCode = T.GoodCode LEFT JOIN GoodCategory c ON c.CatCode = g.CatCode
+        WHERE c.AstCode IS NULL OR c.DivAstCode IS NULL) SET @Err = N'حسابهاي طبقه كالا تعريف نشده است'
+    IF @Err IS NOT NULL
+    BEGIN
+        RAISERROR (@Err, 16, 1)
+        RETURN -1
+    END
+    SELECT @Temp = ISNULL(MAX(TempDocNo), 0) + 1 FROM A_AccDocuments WHERE FinancYear = @FinancYear
+    INSERT INTO A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, AutoFlag, SystemCode, UserCode)
+    VALUES (@FinancYear, @Temp, @Desc, @ToDate, dbo.NtoD(@ToDate), 1, ISNULL(@SysCode, 3), @UserCode)
+    INSERT INTO A_AccAutoDocId (DocDate, UserCode, SysCode, FinancYear, TempDocNo) VALUES (@ToDate, @UserCode, ISNULL(@SysCode, 3), @FinancYear, @Temp)
+    SELECT @idAutoDoc = MAX(idAutoDoc) FROM A_AccAutoDocId WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.AstCode, @Desc + N' - ' + c.CatName, ROUND(SUM(T.Remain * T.Fee), 0), 0
+    FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL) T JOIN Good g ON g.GoodCode = T.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+    LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.AstCode GROUP BY c.CatName, c.AstCode, a.TotalAccCode
+    INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, ArticleDesc, DebtPrice, CredPrice)
+    SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, c.DivAstCode, @Desc + N' - ' + c.CatName, 0, ROUND(SUM(T.Remain * T.Fee), 0)
+    FROM dbo.Ina_fnBeineRahi(@FinancYear, @ToDate, NULL) T JOIN Good g ON g.GoodCode = T.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+    LEFT JOIN A_AstAccIdent a ON a.AstAccCode = c.DivAstCode GROUP BY c.CatName, c.DivAstCode, a.TotalAccCode
+    RETURN 0
+END
+GO
+-- Products made from @FromDate to @ToDate (goods of @GoodCode, a LIKE pattern) per batch (0/'' without one): the receipts of the product's
+-- batch in the period, the materials delivered for it (GoodRecDlv.prodGoodCode/prodBatchNo/prodBatchYear, less those returned) as its
+-- material cost, its wage and overhead at its standard shares in force, and what its receipts hold now (frmproductpricing).
+CREATE FUNCTION dbo.Ina_fnProductCostingList (@FinancYear nvarchar(4), @FromDate int, @ToDate int, @GoodCode nvarchar(30))
+RETURNS TABLE
+AS
+RETURN
+SELECT P.TempDocNo, P.GoodCode, g.GoodName, P.BatchNo, P.BatchYear, P.Amount,
+    ROUND(M.MatPrice + P.Amount * ISNULL(s.StdWageShare, 0) + P.Amount * ISNULL(s.StdOverShare, 0), 0) AS Price, ROUND(M.MatPrice, 0) AS MatPrice,
+    ROUND(P.Amount * ISNULL(s.StdOverShare, 0), 0) AS OverPrice, ROUND(P.Amount * ISNULL(s.StdWageShare, 0), 0) AS WagePrice, g.CountUnit,
+    P.OldMatPrice, P.OldWagePrice, P.OldOverPrice
+FROM (SELECT GoodCode, ISNULL(BatchNo, 0) AS BatchNo, ISNULL(BatchYear, '') AS BatchYear, SUM(Amount) AS Amount, MAX(AutoDocNo) AS TempDocNo,
+        SUM(ISNULL(MatPrice, 0)) AS OldMatPrice, SUM(ISNULL(WagePrice, 0)) AS OldWagePrice, SUM(ISNULL(OverPrice, 0)) AS OldOverPrice
+    FROM GoodRecDlvV WHERE RDType = 1 AND FinancYear = @FinancYear AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode LIKE @GoodCode AND prodGoodCode IS NULL
+    GROUP BY GoodCode, ISNULL(BatchNo, 0), ISNULL(BatchYear, '')) P
+JOIN (SELECT ProdGoodCode, ISNULL(ProdBatchNo, 0) AS ProdBatchNo, ISNULL(ProdBatchYear, '') AS ProdBatchYear,
+        SUM(CASE RDType WHEN 2 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END) AS MatPrice
+    FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND RDDate BETWEEN @FromDate AND @ToDate AND ProdGoodCode IS NOT NULL
+    GROUP BY ProdGoodCode, ISNULL(ProdBatchNo, 0), ISNULL(ProdBatchYear, '')) M
+    ON M.ProdGoodCode = P.GoodCode AND M.ProdBatchNo = P.BatchNo AND M.ProdBatchYear = P.BatchYear
+JOIN Good g ON g.GoodCode = P.GoodCode
+LEFT JOIN INA_StandardFee s ON s.FinancYear = @FinancYear AND s.GoodCode = P.GoodCode
+GO
+-- Prices the receipts of product @GoodCode's batch made from @FromDate to @ToDate (frmproductpricing) at the costs given: each line takes
+-- its share (by amount) of the material, wage and overhead cost, its price being their sum. @CurDate, @SysCode, @UserCode and the pricing
+-- run @IdCalculate are the caller's.
+CREATE PROCEDURE Ina_spProductCosting @FromDate int, @ToDate int, @GoodCode nvarchar(30), @BatchNo int, @BatchYear nvarchar(4), @MatPrice float,
+    @WagePrice float, @OverPrice float, @CurDate int = NULL, @SysCode smallint = NULL, @UserCode int = NULL, @IdCalculate int = NULL
+AS
+BEGIN
+    DECLARE @Amount float
+    SELECT @Amount = SUM(Amount) FROM GoodRecDlvV WHERE RDType = 1 AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode = @GoodCode
+        AND ISNULL(BatchNo, 0) = @BatchNo AND ISNULL(BatchYear, '') = ISNULL(@BatchYear, '') AND prodGoodCode IS NULL
+    IF ISNULL(@Amount, 0) = 0
+    BEGIN
+        RAISERROR (N'رسيد محصول در اين دوره يافت نشد', 16, 1)
+        RETURN -2
+    END
+    UPDATE GoodRecDlv SET MatPrice = ROUND(@MatPrice * Amount / @Amount, 0), WagePrice = ROUND(@WagePrice * Amount / @Amount, 0),
+        OverPrice = ROUND(@OverPrice * Amount / @Amount, 0)
+    WHERE RD_UID IN (SELECT RD_UID FROM GoodRecDlvV WHERE RDType = 1 AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode = @GoodCode
+        AND ISNULL(BatchNo, 0) = @BatchNo AND ISNULL(BatchYear, '') = ISNULL(@BatchYear, '') AND prodGoodCode IS NULL)
+    UPDATE GoodRecDlv SET Price = MatPrice + WagePrice + OverPrice, Fee = CASE WHEN Amount = 0 THEN 0 ELSE (MatPrice + WagePrice + OverPrice) / Amount END
+    WHERE RD_UID IN (SELECT RD_UID FROM GoodRecDlvV WHERE RDType = 1 AND RDDate BETWEEN @FromDate AND @ToDate AND GoodCode = @GoodCode
+        AND ISNULL(BatchNo, 0) = @BatchNo AND ISNULL(BatchYear, '') = ISNULL(@BatchYear, '') AND prodGoodCode IS NULL)
+    RETURN 0
+END
+GO
+-- Bills of materials: the amount of each material (MatCode) in one unit of a product (ProdCode); kept by the production system, which
+-- this repository does not hold (frmProductMaterialFix reads it).
+CREATE TABLE BOM (
+    ProdCode nvarchar(30) NOT NULL,
+    MatCode nvarchar(30) NOT NULL,
+    Amount float NOT NULL,
+    PRIMARY KEY (ProdCode, MatCode)
+)
+GO
+-- Fills the caller's #inaStandardGoods (frmProductMaterialFix) with the products of @FinancYear that have a standard rate and a bill of
+-- materials: their material share against the one computed from the bill (each material at its average receipt fee of the year), the
+-- difference and its per cent. @Mode is the caller's 0.
+CREATE PROCEDURE C_FixMatsharesInit @FinancYear nvarchar(4), @Mode smallint = 0
+AS
+BEGIN
+    DELETE FROM #inaStandardGoods
+    INSERT INTO #inaStandardGoods (Checked, ProdCode, ProdName, MatShare, MatShareCompute, Diff, PerMatDiff, FinancYear, StandardFee, WageShare, OverShare, CatCode, CatName)
+    SELECT 0, s.GoodCode, g.GoodName, ISNULL(s.MatShare, 0), b.MatShare, ISNULL(s.MatShare, 0) - b.MatShare,
+        CASE WHEN ISNULL(s.MatShare, 0) = 0 THEN 100 ELSE ROUND((ISNULL(s.MatShare, 0) - b.MatShare) * 100 / s.MatShare, 2) END, @FinancYear,
+        ISNULL(s.MatShare, 0) + ISNULL(s.WageShare, 0) + ISNULL(s.OverShare, 0), s.WageShare, s.OverShare, g.CatCode, c.CatName
+    FROM INA_StandardFee s
+    JOIN (SELECT o.ProdCode, ROUND(SUM(o.Amount * ISNULL(f.Fee, 0)), 2) AS MatShare FROM BOM o
+        LEFT JOIN (SELECT GoodCode, SUM(Price) / SUM(Amount) AS Fee FROM GoodRecDlv WHERE RDType = 1 AND FinancYear = @FinancYear AND Price IS NOT NULL AND Amount <> 0
+            GROUP BY GoodCode) f ON f.GoodCode = o.MatCode
+        GROUP BY o.ProdCode) b ON b.ProdCode = s.GoodCode
+    JOIN Good g ON g.GoodCode = s.GoodCode LEFT JOIN GoodCategory c ON c.CatCode = g.CatCode
+    WHERE s.FinancYear = @FinancYear
+    ORDER BY s.GoodCode
+END
+GO
+-- Corrects the material share of the products ticked in #inaStandardGoods whose difference passes @Tolerence (frmProductMaterialFix): the
+-- share computed from the bill becomes the one entered, dated @EstDate by @userCode (applied as any entered rate: frmUpdateStandardFee mode 1).
+CREATE PROCEDURE C_FixMatShares @FinancYear nvarchar(4), @Tolerence float = 0.1, @EstDate int = NULL, @userCode int = NULL
+AS
+UPDATE INA_StandardFee SET MatShare = (SELECT t.MatShareCompute FROM #inaStandardGoods t WHERE t.ProdCode = INA_StandardFee.GoodCode),
+    actDate = @EstDate, userCode = @userCode
+WHERE FinancYear = @FinancYear AND GoodCode IN (SELECT ProdCode FROM #inaStandardGoods WHERE Checked = 1 AND ABS(Diff) > @Tolerence)
+GO
+-- Price circulars (008 frmCircularPrice): DocFlag 1 once the circular's adjustments are posted (frmTadilDoc).
+IF COL_LENGTH('GoodPriceTypeH', 'DocFlag') IS NULL ALTER TABLE GoodPriceTypeH ADD DocFlag smallint NOT NULL DEFAULT 0
+GO
+-- The digits of a text as a number (frmTadilDoc reads the circular's number from an adjustment's description); Null without any.
+CREATE FUNCTION dbo.ExtractInteger (@Text nvarchar(4000))
+RETURNS bigint
+AS
+BEGIN
+    DECLARE @i int, @Digits nvarchar(4000), @c nchar(1)
+    SET @i = 1
+    SET @Digits = N''
+    WHILE @i <= LEN(@Text)
+    BEGIN
+        SET @c = SUBSTRING(@Text, @i, 1)
+        IF @c BETWEEN N'0' AND N'9' SET @Digits = @Digits + @c
+        SET @i = @i + 1
+    END
+    IF @Digits = N'' RETURN NULL
+    RETURN CAST(@Digits AS bigint)
+END
+GO
+-- Deletes the adjustment receipts/deliveries (types 1118, 1611) of price circular @PId with their vouchers (frmTadilDoc, frmTadilDocClosing).
+CREATE PROCEDURE I_spDRTadilDel @PId int
+AS
+BEGIN
+    DECLARE @Id int, @Doc int, @Year nvarchar(4), @RDType smallint, @Inv int, @No int
+    SELECT @Id = MIN(idRD) FROM GoodRecDlvH WHERE TypeNo IN (1118, 1611) AND Description LIKE N'%' + N' بخشنامه شماره ' + CAST(@PId AS nvarchar(7)) + N' به%'
+    WHILE @Id IS NOT NULL
+    BEGIN
+        SELECT @Doc = idEstDoc, @Year = FinancYear, @RDType = RDType, @Inv = InvCode, @No = RDNo FROM GoodRecDlvH WHERE idRD = @Id
+        IF @Doc IS NOT NULL EXEC INA_spDeleteDocWithIdRD @Doc
+        EXEC I_spDeleteRecDlv @Year, @RDType, @Inv, @No
+        SELECT @Id = MIN(idRD) FROM GoodRecDlvH WHERE TypeNo IN (1118, 1611) AND Description LIKE N'%' + N' بخشنامه شماره ' + CAST(@PId AS nvarchar(7)) + N' به%'
+    END
+    RETURN 0
+END
+GO
+-- Rial adjustments of one warehouse at @Date (#Tadil: its goods with the value they should have): a receipt of type 1118 raises the
+-- goods whose value is short, a delivery of type 1611 lowers the others, lines without amount; with their warehouse vouchers.
+CREATE PROCEDURE I_spDRTadilPost @FinancYear nvarchar(4), @Inv int, @Date int, @Desc nvarchar(200), @SysCode smallint, @UserCode int
+AS
+BEGIN
+    DECLARE @RDType smallint, @Type smallint, @No int, @Id int
+    SET @RDType = 1
+    WHILE @RDType <= 2
+    BEGIN
+        SET @Type = CASE @RDType WHEN 1 THEN 1118 ELSE 1611 END
+        IF EXISTS (SELECT 1 FROM #Tadil WHERE InvCode = @Inv AND ROUND(CASE @RDType WHEN 1 THEN NewPrice - Price ELSE Price - NewPrice END, 0) > 0)
+        BEGIN
+            SELECT @No = ISNULL(MAX(RDNo), 0) + 1 FROM GoodRecDlvH WHERE RDType = @RDType AND FinancYear = @FinancYear AND InvCode = @Inv
+            INSERT INTO GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description, UserCode)
+            VALUES (@RDType, @FinancYear, @Inv, @No, @Type, @Date, dbo.NtoD(@Date), @Desc, @UserCode)
+            SELECT @Id = idRD FROM GoodRecDlvH WHERE RDType = @RDType AND FinancYear = @FinancYear AND InvCode = @Inv AND RDNo = @No
+            INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price)
+            SELECT @Id, @RDType, @FinancYear, @Inv, @No, GoodCode, 0, 0, ROUND(CASE @RDType WHEN 1 THEN NewPrice - Price ELSE Price - NewPrice END, 0)
+            FROM #Tadil WHERE InvCode = @Inv AND ROUND(CASE @RDType WHEN 1 THEN NewPrice - Price ELSE Price - NewPrice END, 0) > 0 ORDER BY GoodCode
+            EXEC INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @Id
+        END
+        SET @RDType = @RDType + 1
+    END
+END
+GO
+-- Posts the adjustments of price circular @PId (frmTadilDoc): in each warehouse of @InvList ("1,2"; empty or Null: each), the stock of
+-- each good of the circular on the day before it comes in force is valued again at its new buying fee (Pfprice), the difference posted
+-- on that day as a rial adjustment (I_spDRTadilPost) whose description names the circular; an earlier posting of it is replaced.
+-- @AllFlag: the screen sends 0 (consignment goods only) unless a developer unticks it; consignment batches are not told apart in this
+-- database (INA_fnAmani is not written), so each good of the circular is adjusted. Refuses an unknown circular or adjustment types not defined.
+CREATE PROCEDURE I_spDRTadilInsert @PId int, @SysCode smallint, @UserCode int, @AllFlag smallint = 1, @InvList nvarchar(4000) = NULL
+AS
+BEGIN
+    DECLARE @From int, @Year nvarchar(4), @Desc nvarchar(200), @Inv int
+    SELECT @From = h.FromDate, @Desc = N'تعديل' + N' بخشنامه شماره ' + CAST(@PId AS nvarchar(7)) + N' به تاریخ ' + ISNULL(dbo.NtoD(h.InDate), N'') + N' ' + ISNULL(h.Pref, N'')
+    FROM GoodPriceTypeH h WHERE h.PId = @PId
+    SELECT @Year = FinancYear FROM A_FinancYearInf WHERE @From BETWEEN StartDate AND EndDate
+    IF @From IS NULL OR @Year IS NULL
+    BEGIN
+        RAISERROR (N'بخشنامه در سال مالي يافت نشد', 16, 1)
+        RETURN -1
+    END
+    IF NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = 1118) OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 2 AND RecDlvType = 1611)
+    BEGIN
+        RAISERROR (N'نوع رسيد و تحويل تعديل بخشنامه تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    EXEC I_spDRTadilDel @PId
+    CREATE TABLE #Tadil (InvCode int, GoodCode nvarchar(30), Price float, NewPrice float)
+    INSERT INTO #Tadil (InvCode, GoodCode, Price, NewPrice)
+    SELECT v.InvCode, v.GoodCode, SUM(CASE v.RDType WHEN 1 THEN ISNULL(v.Price, 0) ELSE -ISNULL(v.Price, 0) END),
+        SUM(CASE v.RDType WHEN 1 THEN v.Amount ELSE -v.Amount END) * MAX(p.Pfprice)
+    FROM GoodRecDlvV v JOIN GoodPriceType p ON p.PId = @PId AND p.GoodCode = v.GoodCode AND p.Pfprice IS NOT NULL
+    WHERE v.FinancYear = @Year AND v.RDDate < @From
+        AND (ISNULL(@InvList, '') = '' OR ',' + REPLACE(@InvList, ' ', '') + ',' LIKE '%,' + CAST(v.InvCode AS nvarchar(10)) + ',%')
+    GROUP BY v.InvCode, v.GoodCode
+    HAVING SUM(CASE v.RDType WHEN 1 THEN v.Amount ELSE -v.Amount END) > 0
+    SELECT @Inv = MIN(InvCode) FROM #Tadil
+    WHILE @Inv IS NOT NULL
+    BEGIN
+        EXEC I_spDRTadilPost @Year, @Inv, @From, @Desc, @SysCode, @UserCode
+        SELECT @Inv = MIN(InvCode) FROM #Tadil WHERE InvCode > @Inv
+    END
+    RETURN 0
+END
+GO
+-- Year-end rial adjustments (frmTadilDoc): in each warehouse of @InvList, a good with no stock left at @ToDate but a value left over from
+-- its pricing is brought to nothing by a rial adjustment on that day (I_spDRTadilPost). Refuses adjustment types not defined.
+CREATE PROCEDURE I_spDRTadilEndYearInsert @ToDate int, @SysCode smallint, @UserCode int, @InvList nvarchar(4000) = NULL
+AS
+BEGIN
+    DECLARE @Year nvarchar(4), @Inv int
+    SELECT @Year = FinancYear FROM A_FinancYearInf WHERE @ToDate BETWEEN StartDate AND EndDate
+    IF @Year IS NULL OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = 1118) OR NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 2 AND RecDlvType = 1611)
+    BEGIN
+        RAISERROR (N'نوع رسيد و تحويل تعديل بخشنامه تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #Tadil (InvCode int, GoodCode nvarchar(30), Price float, NewPrice float)
+    INSERT INTO #Tadil (InvCode, GoodCode, Price, NewPrice)
+    SELECT InvCode, GoodCode, SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END), 0
+    FROM GoodRecDlvV
+    WHERE FinancYear = @Year AND RDDate <= @ToDate
+        AND (ISNULL(@InvList, '') = '' OR ',' + REPLACE(@InvList, ' ', '') + ',' LIKE '%,' + CAST(InvCode AS nvarchar(10)) + ',%')
+    GROUP BY InvCode, GoodCode
+    HAVING SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END) = 0 AND ROUND(SUM(CASE RDType WHEN 1 THEN ISNULL(Price, 0) ELSE -ISNULL(Price, 0) END), 0) <> 0
+    SELECT @Inv = MIN(InvCode) FROM #Tadil
+    WHILE @Inv IS NOT NULL
+    BEGIN
+        EXEC I_spDRTadilPost @Year, @Inv, @ToDate, N'تعديل ريالي پايان سال', @SysCode, @UserCode
+        SELECT @Inv = MIN(InvCode) FROM #Tadil WHERE InvCode > @Inv
+    END
+    RETURN 0
+END
+GO
