@@ -139,6 +139,8 @@ CREATE TABLE G_GoodBatch (
     -- the batch's identity codes, maker and count, and its test and contract dates (005 frmBatch)
     UID nvarchar(50) NULL, IRC nvarchar(50) NULL, GTIN nvarchar(50) NULL, Country nvarchar(100) NULL, Company nvarchar(100) NULL,
     BCount float NULL, StrCompExp nvarchar(50) NULL, TestDate int NULL, TestDateStr nvarchar(10) NULL, UK_strExpireDate nvarchar(10) NULL, ConstractDate int NULL,
+    -- the lot number and making date 003 sends to TTAC
+    idBatch int IDENTITY(1,1) NOT NULL, insertDate datetime NULL DEFAULT GETDATE(),
     PRIMARY KEY (FinancYear, GoodCode, BatchNo)
 )
 GO

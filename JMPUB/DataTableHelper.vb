@@ -9,7 +9,11 @@ Public Module DataTableHelper
                 Dim V As Object = Row(P.Name)
                 If IsDBNull(V) Then Continue For
                 Dim PT As Type = If(Nullable.GetUnderlyingType(P.PropertyType), P.PropertyType)
-                P.SetValue(Item, If(PT.IsEnum, [Enum].ToObject(PT, V), Convert.ChangeType(V, PT)), Nothing)
+                ' A value the property's type can't take (a lettered good code into an int) is left at its default, as 003's DTOs expect.
+                Try
+                    P.SetValue(Item, If(PT.IsEnum, [Enum].ToObject(PT, V), Convert.ChangeType(V, PT)), Nothing)
+                Catch Ex As Exception When TypeOf Ex Is FormatException OrElse TypeOf Ex Is InvalidCastException OrElse TypeOf Ex Is OverflowException
+                End Try
             Next
             List.Add(Item)
         Next

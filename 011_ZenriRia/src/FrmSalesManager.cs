@@ -236,10 +236,10 @@ namespace ZenriRia
             var paraOptions = new ParallelOptions { MaxDegreeOfParallelism = 15 };
             var count = new TTACBiz().GetFirstDataCount(new PersianCalendar().GetYear(DateTime.Now));
             var index = 0;
-            while (list.Count == 50)
+            while (list.Count > 0 && index < count)
             {
-                index += 50;
-                backgroundWorker1.ReportProgress((index * 10) / count);
+                index += list.Count;
+                backgroundWorker1.ReportProgress((index * 100) / count);
                 Parallel.ForEach(list, paraOptions, item =>
                 {
                     try

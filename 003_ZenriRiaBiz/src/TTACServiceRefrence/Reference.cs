@@ -71,8 +71,9 @@ namespace ZenriRia.Biz.TTACServiceRefrence
             : base(new CustomBinding(new TextMessageEncodingBindingElement(MessageVersion.Soap12WSAddressing10, System.Text.Encoding.UTF8), new HttpTransportBindingElement { MaxReceivedMessageSize = int.MaxValue }),
                    new EndpointAddress(ConfigurationManager.AppSettings["TTACServiceAddress"] ?? "http://localhost:8733/StatisticsService.svc")) { }
 
-        public void Capture(EpcisEvent[] events, Authentication authentication, CallbackService callbackService) => Channel.Capture(events, authentication, callbackService);
-        public CaptureResponse CaptureWithResponse(EpcisEvent[] events, Authentication authentication) => Channel.CaptureWithResponse(events, authentication);
+        // The events go as an array of their declared type: Mono's serializer can't write the ObjectEvent[] that TTACBiz passes as EpcisEvent[].
+        public void Capture(EpcisEvent[] events, Authentication authentication, CallbackService callbackService) => Channel.Capture(Array.ConvertAll(events, e => e), authentication, callbackService);
+        public CaptureResponse CaptureWithResponse(EpcisEvent[] events, Authentication authentication) => Channel.CaptureWithResponse(Array.ConvertAll(events, e => e), authentication);
         public SearchProductResult[] SearchProductsWithResponse(SearchProductParameter p, Authentication authentication) => Channel.SearchProductsWithResponse(p, authentication);
         public SearchBranchResult[] SearchBranchesWithResponse(SearchBranchParameter p, Authentication authentication) => Channel.SearchBranchesWithResponse(p, authentication);
         public SearchPharmacyResult[] SearchPharmaciesWithResponse(SearchPharmacyParameter p, Authentication authentication) => Channel.SearchPharmaciesWithResponse(p, authentication);
