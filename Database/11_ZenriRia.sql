@@ -73,6 +73,20 @@ CREATE TABLE Idm_SupplyChain_TTAC_Factor_Logs (
     ResponseResult int NULL
 )
 GO
+-- The months of each financial year as day numbers (dbo.DtoN) and their length, which the centres' goal reports divide the month's goal by; 1405's months.
+CREATE TABLE A_MonthLimit (
+    FinancYear nvarchar(4) NOT NULL,
+    [Month] int NOT NULL,
+    StartDay int NOT NULL,
+    EndDay int NOT NULL,
+    Mlen int NOT NULL,
+    PRIMARY KEY (FinancYear, [Month])
+)
+GO
+INSERT INTO A_MonthLimit (FinancYear, [Month], StartDay, EndDay, Mlen) VALUES (N'1405', 1, 20090, 20120, 31), (N'1405', 2, 20121, 20151, 31), (N'1405', 3, 20152, 20182, 31),
+    (N'1405', 4, 20183, 20213, 31), (N'1405', 5, 20214, 20244, 31), (N'1405', 6, 20245, 20275, 31), (N'1405', 7, 20276, 20305, 30), (N'1405', 8, 20306, 20335, 30),
+    (N'1405', 9, 20336, 20365, 30), (N'1405', 10, 20366, 20395, 30), (N'1405', 11, 20396, 20425, 30), (N'1405', 12, 20426, 20454, 29)
+GO
 CREATE TABLE R_ClearBank (
     Code nvarchar(2) NOT NULL,
     BankName nvarchar(100) NOT NULL PRIMARY KEY,
@@ -1024,3 +1038,69 @@ BEGIN
     ELSE
         SET @OK = 1
 END
+GO
+-- 011 delay and early payment report (FrmRptSalesPayment): the customer groups ticked (CompanyPersonIdent.EMail).
+CREATE TYPE dbo.CustGroup AS TABLE (GName nvarchar(200) NULL)
+GO
+-- FrmRptSalesPayment: the sales invoices dated @BegDate..@EndDate (at centre @InvCode, of customer @DetailDesc1, visitor @DetailDesc2, number @FactNo
+-- where given; of customers of the groups in @Email where any), a row per receipt against the invoice (typeid 0: its cheque's or receipt's date
+-- CheqDate and amount rowPrice) and a row of what is still owed on it (typeid 1: MandehPrice as of today, NDate). Desc1 is the invoice's credit
+-- days; the screen works out Creditdays and CalAmount.
+CREATE PROCEDURE dbo.S_GetSalesPayment @BegDate nvarchar(10), @EndDate nvarchar(10), @InvCode nvarchar(10), @DetailDesc1 nvarchar(20), @DetailDesc2 nvarchar(20),
+    @FactNo nvarchar(20), @Email dbo.CustGroup READONLY
+AS
+BEGIN
+    DECLARE @NDate int
+    SET @NDate = dbo.SDateN(GETDATE())
+    DECLARE @F TABLE (FinancYear nvarchar(4), FactNo int, FactDate int, StrDate nvarchar(10), InvCode int, DetailCode1 int, DetailCode2 int, FactPrice float, Desc1 int, Paid float)
+    INSERT INTO @F (FinancYear, FactNo, FactDate, StrDate, InvCode, DetailCode1, DetailCode2, FactPrice, Desc1, Paid)
+    SELECT f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, f.DetailCode2, f.FactPrice, ISNULL(f.creditDays, 0),
+           ISNULL((SELECT SUM(i.RowPrice) FROM RecPayItem i WHERE i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo), 0)
+    FROM Fact f LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = f.DetailCode1
+    WHERE f.TypeNo = 12 AND f.StrDate BETWEEN @BegDate AND @EndDate AND (@InvCode IS NULL OR f.InvCode = @InvCode) AND (@DetailDesc1 IS NULL OR f.DetailCode1 = @DetailDesc1)
+      AND (@DetailDesc2 IS NULL OR f.DetailCode2 = @DetailDesc2) AND (@FactNo IS NULL OR f.FactNo = @FactNo)
+      AND (NOT EXISTS (SELECT 1 FROM @Email) OR c.EMail IN (SELECT GName FROM @Email))
+    SELECT 0 AS typeid, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc AS DetailDesc1, f.DetailCode2, d2.DetailAccDesc AS DetailDesc2,
+           f.FactPrice, f.Desc1, CAST(r.DevID AS int) AS DevID, r.ReceiveNo, r.CheqNo, ISNULL(r.cheqDate, r.ReceiveDate) AS CheqDate, ISNULL(r.strCheqDate, r.StrReceiveDate) AS StrCheqDate,
+           CAST(i.RowPrice AS float) AS rowPrice, CAST(0 AS bigint) AS MandehPrice, @NDate AS NDate, 0 AS Creditdays, CAST(0 AS float) AS CalAmount
+    FROM @F f JOIN RecPayItem i ON i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo JOIN RecPay r ON r.idRP = i.idRP
+    LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
+    UNION ALL
+    SELECT 1, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc, f.DetailCode2, d2.DetailAccDesc,
+           f.FactPrice, f.Desc1, CAST(NULL AS int), CAST(NULL AS int), CAST(NULL AS bigint), CAST(NULL AS int), CAST(NULL AS nvarchar(10)),
+           CAST(0 AS float), CAST(f.FactPrice - f.Paid AS bigint), @NDate, 0, CAST(0 AS float)
+    FROM @F f LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
+    WHERE f.FactPrice - f.Paid > 0
+END
+GO
+-- FrmRptSalesPayment, by customer: the same invoices, what was received on them and what is owed; the early-payment discount (@TajilPer a month on
+-- what was received before the due date, the invoice's date plus its credit days) and the delay charge (@TakhirPer a month on what was received, or
+-- is still owed today, more than @DaysTakhir days after the due date).
+CREATE PROCEDURE dbo.S_GetSalesPaymentDetail @BegDate nvarchar(10), @EndDate nvarchar(10), @InvCode nvarchar(10), @DetailDesc1 nvarchar(20), @DetailDesc2 nvarchar(20),
+    @FactNo nvarchar(20), @Email dbo.CustGroup READONLY, @TajilPer float, @TakhirPer float, @DaysTakhir int
+AS
+BEGIN
+    DECLARE @NDate int
+    SET @NDate = dbo.SDateN(GETDATE())
+    DECLARE @F TABLE (FinancYear nvarchar(4), FactNo int, DetailCode1 int, FactPrice float, Due int, Paid float)
+    INSERT INTO @F (FinancYear, FactNo, DetailCode1, FactPrice, Due, Paid)
+    SELECT f.FinancYear, f.FactNo, f.DetailCode1, f.FactPrice, f.FactDate + ISNULL(f.creditDays, 0),
+           ISNULL((SELECT SUM(i.RowPrice) FROM RecPayItem i WHERE i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo), 0)
+    FROM Fact f LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = f.DetailCode1
+    WHERE f.TypeNo = 12 AND f.StrDate BETWEEN @BegDate AND @EndDate AND (@InvCode IS NULL OR f.InvCode = @InvCode) AND (@DetailDesc1 IS NULL OR f.DetailCode1 = @DetailDesc1)
+      AND (@DetailDesc2 IS NULL OR f.DetailCode2 = @DetailDesc2) AND (@FactNo IS NULL OR f.FactNo = @FactNo)
+      AND (NOT EXISTS (SELECT 1 FROM @Email) OR c.EMail IN (SELECT GName FROM @Email))
+    DECLARE @P TABLE (DetailCode1 int, Received float, Owed float, Days int)
+    INSERT INTO @P (DetailCode1, Received, Owed, Days)
+    SELECT f.DetailCode1, i.RowPrice, 0, ISNULL(r.cheqDate, r.ReceiveDate) - f.Due
+    FROM @F f JOIN RecPayItem i ON i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo JOIN RecPay r ON r.idRP = i.idRP
+    INSERT INTO @P (DetailCode1, Received, Owed, Days)
+    SELECT f.DetailCode1, 0, f.FactPrice - f.Paid, @NDate - f.Due FROM @F f WHERE f.FactPrice - f.Paid > 0
+    SELECT s.DetailCode1, d.DetailAccDesc AS DetailDesc1, s.CountFact, s.FactPrice, s.Paid, s.FactPrice - s.Paid AS MandehPrice, p.TajilPrice, p.TakhirPrice, p.TakhirPrice - p.TajilPrice AS CalAmount
+    FROM (SELECT DetailCode1, COUNT(*) AS CountFact, SUM(FactPrice) AS FactPrice, SUM(Paid) AS Paid FROM @F GROUP BY DetailCode1) s
+    JOIN (SELECT DetailCode1, CAST(ROUND(SUM(CASE WHEN Received > 0 AND Days < 0 THEN -Days / 30.0 * @TajilPer * Received ELSE 0 END), 0) AS float) AS TajilPrice,
+                 CAST(ROUND(SUM(CASE WHEN Days > @DaysTakhir THEN (Days - @DaysTakhir) / 30.0 * @TakhirPer * (Received + Owed) ELSE 0 END), 0) AS float) AS TakhirPrice
+          FROM @P GROUP BY DetailCode1) p ON p.DetailCode1 = s.DetailCode1
+    LEFT JOIN A_DetailAccIdent d ON d.DetailAccCode = s.DetailCode1
+END
+GO

@@ -30,4 +30,45 @@ Public Class ZenriRiaJobs3Tests
         Assert.Equal({"تعداد 1 فاکتور با موفقیت در سامانه ثبت گردید"}, Said)
         Assert.Equal({"1803 36 -1"}, J.Rows("Select l.TypeNo, Len(l.EventId), IsNull(l.ResponseResult, -1) From Idm_SupplyChain_TTAC_Receiving_Logs l Join GoodRecDlvH h On h.idRD = l.idRD Where h.DetailCode = 9401"))
     End Sub
+
+    ' ZenriRiaJobsTests' parties and 9401's invoice of 7000 (3 x Z9401, 2 x Z9402); 9401 in customer group "گروه آزمون"; a cheque of 3000 (940101) received from him
+    ' against the invoice, due in ten days, in its first state (as the receipt screen keeps it); returns the invoice's number.
+    Private Shared Function InvoicedAndPartPaid() As Integer
+        J.Parties()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 1 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 1 Delete From RecPay Where ReceiveNo = 9401 And DevID = 1" &
+                                     " Update CompanyPersonIdent Set EMail = N'گروه آزمون' Where CompanyCode = 9401"))
+        Dim No = J.Invoiced()
+        Ui.Run(Sub()
+                   Dim N = DateConvert.DtoN(Pub1.curDate)
+                   SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
+                                   " Values (N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'ملت', N'1234567', N'مشتري پخش')" &
+                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 1, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 1 And ReceiveNo = 9401" &
+                                   " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 1 And ReceiveNo = 9401")
+               End Sub)
+        Return No
+    End Function
+
+    ' A grid's rows as the named cells' values (amounts to two places) joined by spaces.
+    Private Shared Function Lines(ByVal G As Janus.Windows.GridEX.GridEX, ParamArray Cols() As String) As String()
+        Return Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", Cols.Select(Function(C) G.GetRow(I).Cells(C).Value).Select(Function(V) Convert.ToString(If(TypeOf V Is Double, Math.Round(CDbl(V), 2), V))))).ToArray
+    End Function
+
+    ' گزارش تاخیر و تعجیل over the working day, group "گروه آزمون" ticked, 2% a month for delay: 9401's invoice with the cheque received on it (due 10 days after
+    ' the invoice, so a charge of 10/30 x 2% x 3000 = 20) and the 4000 still owed; by customer, 7000 sold, 3000 received, 4000 owed.
+    <Fact>
+    Public Sub DelayAndEarlyPaymentReportListsTheInvoicesReceiptsAndWhatIsOwed()
+        Dim No = InvoicedAndPartPaid()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesPayment)("گزارش تاخیر و تعجیل",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "txtTakhir"), Control).Text = "2"
+                Dim G = CType(Members.Field(R, "gridInv"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"گروه آزمون"}, Lines(G, "email"))
+                G.GetRow(0).Cells(0).Value = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({No & " 0 940101 3000 10 20", No & " 1  0 0 0"}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "CheqNo", "rowPrice", "Creditdays", "CalAmount"))
+                Assert.Equal({"9401 7000 3000 4000"}, Lines(CType(Members.Field(R, "gridRaas"), Janus.Windows.GridEX.GridEX), "DetailCode1", "FactPrice", "Paid", "MandehPrice"))
+            End Sub)
+    End Sub
 End Class

@@ -21,6 +21,8 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
             // gridInv on every load.
             DataTable dt = Utility.DataAdapter(@"select distinct email from CompanyPersonIdent
 						  where (email is not null) and email <>''");
+            // Column 0 is the grid's tick column (its layout is not shipped).
+            dt.Columns.Add("Select", typeof(bool)).SetOrdinal(0);
             gridInv.DataSource = dt;
         }
         private void radButton7_Click(object sender, EventArgs e)

@@ -28,6 +28,8 @@ namespace ZenriRia.DistributionSystem.Reports.Payment
             cmbChequeStatus.ValueMember = "StatusCode";
             cmbChequeStatus.DisplayMember = "StatusName";
 
+            // Column 0 of the device grids is their tick column (the grids' layout is not shipped).
+            foreach (var dt in new[] { chequeDt, cashDt, bankDt }) dt.Columns.Add("Select", typeof(bool)).SetOrdinal(0);
             gridChequeDev.DataSource = chequeDt;
             gridCashDev.DataSource = cashDt;
             gridBankDev.DataSource = bankDt;
