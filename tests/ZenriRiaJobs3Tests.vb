@@ -71,4 +71,35 @@ Public Class ZenriRiaJobs3Tests
                 Assert.Equal({"9401 7000 3000 4000"}, Lines(CType(Members.Field(R, "gridRaas"), Janus.Windows.GridEX.GridEX), "DetailCode1", "FactPrice", "Paid", "MandehPrice"))
             End Sub)
     End Sub
+
+    ' گزارش اهداف مراکز for this month of 1405: centre 1's goals (2,600,000 of sales and 1,300,000 collected in a month of 30 days, by the day over 26 days; entered
+    ' as data, no screen keeps them) against today's invoice of 7000 and the 3000 received on it.
+    <Fact>
+    Public Sub CentreGoalsReportSetsTheMonthsSalesAndReceiptsAgainstTheGoals()
+        InvoicedAndPartPaid()
+        Dim Month = CInt(Pub1.curDate.Substring(5, 2))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 112 Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, ItemDesc1) Values (112, N'1405', " & Month & ", 1, N'1', 2600000, N'1300000')"))
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptGoalOverInv)("گزارش اهداف مراکز",
+            Sub(R)
+                CType(Members.Field(R, "txtD"), Control).Text = CStr(Month)
+                CType(Members.Field(R, "txtM"), Control).Text = "1405"
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({"1 7000 3000 100000 50000 7000 3000 2600000 1300000"}, Lines(CType(Members.Field(R, "gridEX1"), Janus.Windows.GridEX.GridEX), "InvCode", "CurPrice", "CurPay", "SalesGoalDaily", "VosolGoalDaily", "Price", "Pay", "SalesGoal", "VosolGoal"))
+            End Sub)
+    End Sub
+
+    ' گزارش کلی مالی و خزانه, the received cheques' device ticked, by their last state: the cheque received against 9401's invoice, still being collected.
+    <Fact>
+    Public Sub FinanceReportListsTheChequeReceivedOnTheInvoice()
+        InvoicedAndPartPaid()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Payment.FrmRptPaymentAll)("گزارش کلی مالی و خزانه",
+            Sub(R)
+                Dim D = CType(Members.Field(R, "gridChequeDev"), Janus.Windows.GridEX.GridEX)
+                D.Row = 0
+                D.GetRow(Enumerable.Range(0, D.RowCount).Single(Function(I) CInt(D.GetRow(I).Cells("DevId").Value) = 1)).Cells(0).Value = True
+                CType(Members.Field(R, "rdbLastStatus"), RadioButton).Checked = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({"940101 مشتري پخش 3000 در جريان وصول"}, Lines(CType(Members.Field(R, "gridCheque"), Janus.Windows.GridEX.GridEX), "CheqNo", "CustName", "Price", "LastStatusName"))
+            End Sub)
+    End Sub
 End Class
