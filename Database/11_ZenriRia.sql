@@ -1104,3 +1104,30 @@ BEGIN
     LEFT JOIN A_DetailAccIdent d ON d.DetailAccCode = s.DetailCode1
 END
 GO
+-- 011 stock of a distribution centre (FrmRptStockQty, the order's detail): of year @FinancYear up to day @BaseDate, goods like @GoodCode at centre @InvCode
+-- (0 all), by centre, good and batch: the stock its vouchers leave and, with @Block 1, what approved orders not yet invoiced hold of it (BlockAmount;
+-- with @LogicalDay over 0 only the orders of its last @LogicalDay days).
+CREATE FUNCTION dbo.i_stock_batch (@FinancYear nvarchar(5), @BaseDate int, @GoodCode nvarchar(30), @InvCode int, @Block int, @LogicalDay int)
+RETURNS @S TABLE (InvCode int, GoodCode nvarchar(30), BatchNo int, BatchYear nvarchar(4), stock float, BlockAmount float)
+AS
+BEGIN
+    INSERT INTO @S (InvCode, GoodCode, BatchNo, BatchYear, stock, BlockAmount)
+    SELECT InvCode, GoodCode, BatchNo, BatchYear, SUM(stock), SUM(BlockAmount)
+    FROM (SELECT h.InvCode, d.GoodCode, ISNULL(d.BatchNo, 0) AS BatchNo, ISNULL(d.BatchYear, h.FinancYear) AS BatchYear, (-2 * h.RDType + 3) * d.Amount AS stock, 0 AS BlockAmount
+          FROM GoodRecDlvH h JOIN GoodRecDlv d ON d.idRD = h.idRD
+          WHERE h.FinancYear = RTRIM(@FinancYear) AND h.RDDate <= @BaseDate AND d.GoodCode LIKE @GoodCode AND (@InvCode = 0 OR h.InvCode = @InvCode)
+          UNION ALL
+          SELECT v.InvCode, v.GoodCode, ISNULL(v.BatchNo, 0), ISNULL(v.BatchYear, v.FinancYear), 0, v.Amount
+          FROM GoodRDBaseV v
+          WHERE @Block = 1 AND v.TypeNo = 1801 AND v.CompFlag = 0 AND v.FinancYear = RTRIM(@FinancYear) AND v.GoodCode LIKE @GoodCode AND (@InvCode = 0 OR v.InvCode = @InvCode)
+            AND (ISNULL(@LogicalDay, 0) <= 0 OR v.BaseDate > @BaseDate - @LogicalDay)) s
+    GROUP BY InvCode, GoodCode, BatchNo, BatchYear
+    RETURN
+END
+GO
+-- The same at centre @InvCode, with what approved orders hold (the order's detail in the sales manager).
+CREATE FUNCTION dbo.I_Stock_batchOverInv (@FinancYear nvarchar(5), @BaseDate int, @InvCode int)
+RETURNS TABLE
+AS
+RETURN (SELECT * FROM dbo.i_stock_batch(@FinancYear, @BaseDate, '%', @InvCode, 1, 0))
+GO

@@ -102,4 +102,111 @@ Public Class ZenriRiaJobs3Tests
                 Assert.Equal({"940101 مشتري پخش 3000 در جريان وصول"}, Lines(CType(Members.Field(R, "gridCheque"), Janus.Windows.GridEX.GridEX), "CheqNo", "CustName", "Price", "LastStatusName"))
             End Sub)
     End Sub
+
+    ' 9401's invoice (3 x Z9401 for 3000, 2 x Z9402 for 4000) with its goods in group 9431 of supplier 9431 (class 95), priced on the price list from
+    ' 1405/01/01 (buying 800 / 1600, selling 1000 / 2000), 10 x Z9401 received at centre 1 before it; the sale delivery's type (1803) defined, as the
+    ' voucher types screen keeps it.
+    Private Shared Sub SuppliedAndInvoiced()
+        J.Parties()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 9431) Delete From GoodRecDlvH Where RDType = 1 And RDNo = 9431" &
+                                     " Delete From GoodPriceType Where PId = 9431 Delete From GoodPriceTypeH Where PId = 9431 Delete From GoodGroup Where GID = 9431" &
+                                     " Delete From CompanyPersonIdent Where CompanyCode = 9431 Delete From A_DetailAccIdent Where DetailAccCode = 9431 Delete From GoodRDType Where RecDlvType = 1803" &
+                                     " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 95) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'تامين كنندگان پخش', 11)" &
+                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9431, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9431)" &
+                                     " Insert Into GoodGroup (GID, GName, Capacity) Values (9431, N'گروه پخش', 9431) Update Good Set GID = 9431, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
+                                     " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1803, N'حواله فروش پخش', 2)" &
+                                     " Insert Into GoodPriceTypeH (PId, FromDate) Values (9431, " & DateConvert.DtoN("1405/01/01") & ")" &
+                                     " Insert Into GoodPriceType (PId, GoodCode, Pfprice, Psprice) Values (9431, N'Z9401', 800, 1000), (9431, N'Z9402', 1600, 2000)" &
+                                     " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode) Values (1, N'1405', 1, 9431, 101, " & DateConvert.DtoN("1405/01/11") & ", N'1405/01/11', 9431)" &
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear) Select idRD, 1, N'1405', 1, 9431, 1, N'Z9401', 10, 800, 8000, 0, N'1405' From GoodRecDlvH Where RDType = 1 And RDNo = 9431"))
+        J.Invoiced()
+    End Sub
+
+    ' Report Button of the "پخش" tab over the working day: its dates set, any other input given by Input, "show" (btnOk) clicked without a message; then Check.
+    Private Shared Sub Report(Of T As Form)(ByVal Button As String, ByVal Input As Action(Of T), ByVal Check As Action(Of T))
+        J.Screen(Of T)(Button,
+            Sub(R)
+                For Each D In {"startdate", "enddate"}
+                    Dim F = GetType(T).GetField(D, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    If F IsNot Nothing Then CType(F.GetValue(R), JALNETIXCalendar).TextDate = Pub1.curDate
+                Next
+                Input(R)
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Check(R)
+            End Sub)
+    End Sub
+
+    Private Shared Function Grid(ByVal F As Form, ByVal Name As String) As Janus.Windows.GridEX.GridEX
+        Return CType(Members.Field(F, Name), Janus.Windows.GridEX.GridEX)
+    End Function
+
+    ' فروش مراکز توزیع: centre 1's one invoice of 5 goods for 7000, all of the day's sales.
+    <Fact>
+    Public Sub CentresSalesReportSumsTheInvoice()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptSalesOverInv)("فروش مراکز توزیع", Sub(R) Return,
+            Sub(R) Assert.Equal({"1 1 5 7000 100"}, Lines(Grid(R, "gridInv"), "InvCode", "CountFact", "SumAmount", "SumPrice", "SalePer")))
+    End Sub
+
+    ' گزارش فروش کالا: each good sold with its supplier, Z9402 (4000) ranked above Z9401 (3000) by price.
+    <Fact>
+    Public Sub GoodsSalesReportRanksTheGoodsSold()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptProductSales)("گزارش فروش کالا", Sub(R) Return,
+            Sub(R) Assert.Equal({"Z9401 9431 3 3000 2", "Z9402 9431 2 4000 1"}, Lines(Grid(R, "gridEX2"), "GoodCode", "Capacity", "SumAmount", "SumPrice", "RankPrice").OrderBy(Function(X) X)))
+    End Sub
+
+    ' گزارش فروش و موجودی در سطح مراکز و کالا: centre 1 sold 7000 and holds 7 x Z9401 bought at 800.
+    <Fact>
+    Public Sub CentresSalesAndStockReportSumsTheSalesAndTheStock()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesAndStockOnInvCode)("گزارش فروش و موجودی در سطح مراکز و کالا", Sub(R) Return,
+            Sub(R) Assert.Equal({"1 7000 5600"}, Lines(Grid(R, "gridBasket"), "InvCode", "SumPrice", "StockBuyPrice")))
+    End Sub
+
+    ' کاردکس تعدادی و ریالی: Z9401 delivered on its sale (1803), 3 for 3000.
+    <Fact>
+    Public Sub KardexShowsTheSaleDelivery()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Stock.FrmStockTransaction)("کاردکس تعدادی و ریالی", Sub(R) Return,
+            Sub(R) Assert.Contains("Z9401 -3 -3000", Lines(Grid(R, "gridBasket"), "GoodCode", "Stock1803", "Price1803")))
+    End Sub
+
+    ' گزارش موجودی - جوایز - فروش, all goods: each good's supplier, its sales over the day and its stock.
+    <Fact>
+    Public Sub StockPrizesAndSalesReportListsEachGoodsSales()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptPromotionAndSales)("گزارش موجودی - جوایز - فروش", Sub(R) CType(Members.Field(R, "rdbAll"), RadioButton).Checked = True,
+            Sub(R) Assert.Equal({"9431 Z9401 3 3000 7", "9431 Z9402 2 4000 -2"}, Lines(Grid(R, "gridLine"), "DetailAccCode", "goodcode", "sAmount", "sPrice", "stock").OrderBy(Function(X) X)))
+    End Sub
+
+    ' گزارش گردش کالا of Z9401: the centre it moved at (its receipt and its sale delivery).
+    <Fact>
+    Public Sub GoodsMovementReportListsTheCentreItMovedAt()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptGoodTrans)("گزارش گردش کالا", Sub(R) CType(Members.Field(R, "ucProd"), UCSelector).ID = "Z9401",
+            Sub(R) Assert.Equal({"1"}, Lines(Grid(R, "gridInv"), "InvCode")))
+    End Sub
+
+    ' گزارش خرید و فروش ماهیانه: this month's sales of each good and the 10 x Z9401 bought in the first month.
+    <Fact>
+    Public Sub MonthlyReportSetsEachGoodsSalesInItsMonth()
+        SuppliedAndInvoiced()
+        Dim M = Pub1.curDate.Substring(5, 2)
+        Report(Of ZenriRia.DistributionSystem.Reports.Stock.FrmRptSaleAndBuyOverMonth)("گزارش خرید و فروش ماهیانه", Sub(R) Return,
+            Sub(R) Assert.Equal({"Z9401 3 3000 10", "Z9402 2 4000 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "SumAmount" & M, "SumPrice" & M, "BuyAmount01").OrderBy(Function(X) X)))
+    End Sub
+
+    ' موجودی مرکز توزیع: centre 1's row double-clicked lists its goods with their stock (7 x Z9401 left; 2 x Z9402 delivered without a receipt).
+    <Fact>
+    Public Sub CentresStockListsItsGoods()
+        SuppliedAndInvoiced()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Stock.FrmRptStockQty)("موجودی مرکز توزیع",
+            Sub(R)
+                Dim G = Grid(R, "gridInv")
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CInt(G.GetRow(I).Cells("InvCode").Value) = 1)
+                Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, G.Row))))
+                Assert.Equal({"Z9401 7 0", "Z9402 -2 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "stock", "BlockAmount").Where(Function(X) X.StartsWith("Z94")).OrderBy(Function(X) X))
+            End Sub)
+    End Sub
 End Class
