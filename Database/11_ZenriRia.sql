@@ -1060,6 +1060,11 @@ BEGIN
     WHERE f.TypeNo = 12 AND f.StrDate BETWEEN @BegDate AND @EndDate AND (@InvCode IS NULL OR f.InvCode = @InvCode) AND (@DetailDesc1 IS NULL OR f.DetailCode1 = @DetailDesc1)
       AND (@DetailDesc2 IS NULL OR f.DetailCode2 = @DetailDesc2) AND (@FactNo IS NULL OR f.FactNo = @FactNo)
       AND (NOT EXISTS (SELECT 1 FROM @Email) OR c.EMail IN (SELECT GName FROM @Email))
+    -- the rows go out from a declared table, so each column keeps its type when no row has a value in it (an invoice without receipts)
+    DECLARE @R TABLE (typeid int, FinancYear nvarchar(4), FactNo int, FactDate int, StrDate nvarchar(10), InvCode int, DetailCode1 int, DetailDesc1 nvarchar(200), DetailCode2 int,
+        DetailDesc2 nvarchar(200), FactPrice float, Desc1 int, DevID int, ReceiveNo int, CheqNo bigint, CheqDate int, StrCheqDate nvarchar(10), rowPrice float, MandehPrice bigint,
+        NDate int, Creditdays int, CalAmount float)
+    INSERT INTO @R
     SELECT 0 AS typeid, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc AS DetailDesc1, f.DetailCode2, d2.DetailAccDesc AS DetailDesc2,
            f.FactPrice, f.Desc1, CAST(r.DevID AS int) AS DevID, r.ReceiveNo, r.CheqNo, ISNULL(r.cheqDate, r.ReceiveDate) AS CheqDate, ISNULL(r.strCheqDate, r.StrReceiveDate) AS StrCheqDate,
            CAST(i.RowPrice AS float) AS rowPrice, CAST(0 AS bigint) AS MandehPrice, @NDate AS NDate, 0 AS Creditdays, CAST(0 AS float) AS CalAmount
@@ -1071,6 +1076,7 @@ BEGIN
            CAST(0 AS float), CAST(f.FactPrice - f.Paid AS bigint), @NDate, 0, CAST(0 AS float)
     FROM @F f LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
     WHERE f.FactPrice - f.Paid > 0
+    SELECT * FROM @R
 END
 GO
 -- FrmRptSalesPayment, by customer: the same invoices, what was received on them and what is owed; the early-payment discount (@TajilPer a month on

@@ -10,7 +10,7 @@ Public Class ZenriRiaJobs3Tests
     ' address the setting gives (the good's batch 0 with its expiry date, as the batch screen keeps it); its log keeps the event's id and awaits the service's answer, and the count sent is told.
     <Fact>
     Public Sub DeliveryIsSentToTheStatisticsService()
-        J.Parties()
+        NoReceipt()
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'Z9401' Insert Into GoodCompInfo (GoodCode, OtherT6, OtherT7) Values (N'Z9401', N'06260001000011', N'1234567890123456')" &
                                      " Delete From G_GoodBatch Where GoodCode = N'Z9401' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc, UK_strExpireDate) Values (N'1405', N'Z9401', 0, N'-', N'2028/06/30')" &
                                      " Update Inventory Set Cardnobranch = N'6260001000028' Where InvCode = 1 Update CompanyPersonIdent Set Spec37 = N'6260001000035' Where CompanyCode = 9401"))
@@ -34,9 +34,8 @@ Public Class ZenriRiaJobs3Tests
     ' ZenriRiaJobsTests' parties and 9401's invoice of 7000 (3 x Z9401, 2 x Z9402); 9401 in customer group "گروه آزمون"; a cheque of 3000 (940101) received from him
     ' against the invoice, due in ten days, in its first state (as the receipt screen keeps it); returns the invoice's number.
     Private Shared Function InvoicedAndPartPaid() As Integer
-        J.Parties()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 1 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 1 Delete From RecPay Where ReceiveNo = 9401 And DevID = 1" &
-                                     " Update CompanyPersonIdent Set EMail = N'گروه آزمون' Where CompanyCode = 9401"))
+        NoReceipt()
+        Ui.Run(Sub() SQLLib.ExecuteX("Update CompanyPersonIdent Set EMail = N'گروه آزمون' Where CompanyCode = 9401"))
         Dim No = J.Invoiced()
         Ui.Run(Sub()
                    Dim N = DateConvert.DtoN(Pub1.curDate)
@@ -47,6 +46,12 @@ Public Class ZenriRiaJobs3Tests
                End Sub)
         Return No
     End Function
+
+    ' ZenriRiaJobsTests' parties, without the cheque InvoicedAndPartPaid receives (which would fall on the next invoice of the same number).
+    Private Shared Sub NoReceipt()
+        J.Parties()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 1 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 1 Delete From RecPay Where ReceiveNo = 9401 And DevID = 1"))
+    End Sub
 
     ' A grid's rows as the named cells' values (amounts to two places) joined by spaces.
     Private Shared Function Lines(ByVal G As Janus.Windows.GridEX.GridEX, ParamArray Cols() As String) As String()
@@ -69,6 +74,21 @@ Public Class ZenriRiaJobs3Tests
                 Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
                 Assert.Equal({No & " 0 940101 3000 10 20", No & " 1  0 0 0"}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "CheqNo", "rowPrice", "Creditdays", "CalAmount"))
                 Assert.Equal({"9401 7000 3000 4000"}, Lines(CType(Members.Field(R, "gridRaas"), Janus.Windows.GridEX.GridEX), "DetailCode1", "FactPrice", "Paid", "MandehPrice"))
+            End Sub)
+    End Sub
+
+    ' گزارش تاخیر و تعجیل with "no cheque" ticked, for an invoice nothing was received on: its 7000 owed, due on its own date.
+    <Fact>
+    Public Sub DelayReportTakesAnInvoiceWithoutReceipts()
+        NoReceipt()
+        Dim No = J.Invoiced()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesPayment)("گزارش تاخیر و تعجیل",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "ChkNoCheq"), CheckBox).Checked = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({No & " 1 7000 " & Pub1.curDate}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "MandehPrice", "StrCheqDate"))
             End Sub)
     End Sub
 
@@ -107,7 +127,7 @@ Public Class ZenriRiaJobs3Tests
     ' 1405/01/01 (buying 800 / 1600, selling 1000 / 2000), 10 x Z9401 received at centre 1 before it; the sale delivery's type (1803) defined, as the
     ' voucher types screen keeps it.
     Private Shared Sub SuppliedAndInvoiced()
-        J.Parties()
+        NoReceipt()
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 9431) Delete From GoodRecDlvH Where RDType = 1 And RDNo = 9431" &
                                      " Delete From GoodPriceType Where PId = 9431 Delete From GoodPriceTypeH Where PId = 9431 Delete From GoodGroup Where GID = 9431" &
                                      " Delete From CompanyPersonIdent Where CompanyCode = 9431 Delete From A_DetailAccIdent Where DetailAccCode = 9431 Delete From GoodRDType Where RecDlvType = 1803" &
