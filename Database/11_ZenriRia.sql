@@ -683,6 +683,9 @@ BEGIN
         INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BaseItemID, BaseItemRow, BatchNo, BatchYear)
         SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, b.ItemRow, b.GoodCode, b.Amount, b.Fee, b.Amount * b.Fee, 1801, @FinancYear, @OkNo, b.Id, b.ItemRow, ISNULL(b.BatchNo, 0), ISNULL(b.BatchYear, @FinancYear)
         FROM GoodRDBase b WHERE b.TypeNo = 1801 AND b.FinancYear = @FinancYear AND b.RDBaseNo = @OkNo
+        -- each invoice line keeps the delivery line it went out on (the supplier summary reads the sales through it)
+        UPDATE FactItem1 SET RD_UID = (SELECT d.RD_UID FROM GoodRecDlv d WHERE d.idRD = @idRD AND d.ItemRow = FactItem1.FactRowId AND d.GoodCode = FactItem1.GoodCode)
+        WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         UPDATE Fact SET BaseTypeNo = 1803, BaseYear = @FinancYear, BaseNo = @RDNo WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         IF EXISTS (SELECT 1 FROM S_SalesPromotion WHERE OrderOkID = @InidBase AND FactNo = @FactNo AND ISNULL(GoodCode, '') <> '' AND ProQty > 0)
         BEGIN

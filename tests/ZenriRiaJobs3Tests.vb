@@ -229,4 +229,12 @@ Public Class ZenriRiaJobs3Tests
                 Assert.Equal({"Z9401 7 0", "Z9402 -2 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "stock", "BlockAmount").Where(Function(X) X.StartsWith("Z94")).OrderBy(Function(X) X))
             End Sub)
     End Sub
+
+    ' گزارش کلی تامین کنندگان over the working day: supplier 9431's sales of the goods of his batches received (3 x Z9401 for 3000) and his stock (7 x Z9401).
+    <Fact>
+    Public Sub SuppliersReportSumsTheSalesOfTheGoodsReceivedFromHim()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptTotalSupplier)("گزارش کلی تامین کنندگان", Sub(R) Return,
+            Sub(R) Assert.Equal({"9431 3000 3000 7"}, Lines(Grid(R, "gridProd"), "DetailAccCode", "SalesPriceA", "SumSalesPrice", "StockA")))
+    End Sub
 End Class
