@@ -237,4 +237,28 @@ Public Class ZenriRiaJobs3Tests
         Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptTotalSupplier)("گزارش کلی تامین کنندگان", Sub(R) Return,
             Sub(R) Assert.Equal({"9431 3000 3000 7"}, Lines(Grid(R, "gridProd"), "DetailAccCode", "SalesPriceA", "SumSalesPrice", "StockA")))
     End Sub
+
+    ' آنالیز فروش و وصول روزانه, centre 1 ticked: the day's invoice (7000), 1 x Z9401 returned on it (مدیریت فاکتورهای برگشتی) and the cheque received on it (3000).
+    <Fact>
+    Public Sub DailySalesReportSetsTheDaysSalesReturnsAndReceipts()
+        InvoicedAndPartPaid()
+        J.Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() J.Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
+                        CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
+                        Dim G = Grid(E, "gridFactProd")
+                        G.GetRow(Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")).Cells("RetQty").Value = 1
+                        Assert.Empty(Dialogs.Answering(Sub() J.Click(E, "btnCheck")))
+                        Dialogs.Answering(Of FrmConfirmFactReturn)(Sub() J.Click(E, "btnOk"), Sub(F) Dialogs.Answering(Sub() J.Click(F, "btnOk")))
+                    End Sub)
+            End Sub)
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptSaleDaily)("آنالیز فروش و وصول روزانه",
+            Sub(R)
+                Dim C = CType(Members.Field(R, "cmbInv"), Telerik.WinControls.UI.RadCheckedDropDownList)
+                C.SetItemChecked(Enumerable.Range(0, C.Items.Count).Single(Function(I) CInt(CType(C.Items(I), DataRowView)("InvCode")) = 1), True)
+            End Sub,
+            Sub(R) Assert.Equal({Pub1.curDate & " 7000 -1000 6000 100 3000"}, Lines(Grid(R, "gridInv"), "StrDate", "Price", "RetPrice", "SumPrice", "RetPer", "VPrice")))
+    End Sub
 End Class
