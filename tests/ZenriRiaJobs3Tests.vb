@@ -40,7 +40,7 @@ Public Class ZenriRiaJobs3Tests
         Ui.Run(Sub()
                    Dim N = DateConvert.DtoN(Pub1.curDate)
                    SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
-                                   " Values (N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'ملت', N'1234567', N'مشتري پخش')" &
+                                   " Values (N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
                                    " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 1, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 1 And ReceiveNo = 9401" &
                                    " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 1 And ReceiveNo = 9401")
                End Sub)
@@ -260,5 +260,39 @@ Public Class ZenriRiaJobs3Tests
                 C.SetItemChecked(Enumerable.Range(0, C.Items.Count).Single(Function(I) CInt(CType(C.Items(I), DataRowView)("InvCode")) = 1), True)
             End Sub,
             Sub(R) Assert.Equal({Pub1.curDate & " 7000 -1000 6000 100 3000"}, Lines(Grid(R, "gridInv"), "StrDate", "Price", "RetPrice", "SumPrice", "RetPer", "VPrice")))
+    End Sub
+
+    ' ساخت دیسک کلر (دريافت و پرداخت) for the Tejarat duty bank: loading before a duty bank is chosen is refused; depositor 9412 typed (his account and branch
+    ' found), the cheque received on 9401's invoice loaded, ticked, its branch code typed and saved: the clearing file holds its fixed-width line.
+    <Fact>
+    Public Sub ClearingDiskWritesTheTickedChequesLine()
+        InvoicedAndPartPaid()
+        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i23-Cftb.dat")
+        IO.File.Delete(Path)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_BankAccount Where DetailAccCode = 9412 Delete From A_DetailAccIdent Where DetailAccCode = 9412" &
+                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9412, N'شركت پخش') Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9412, N'654321', N'123456')"))
+        MainTests.FromRibbon("دريافت و پرداخت", "ساخت دیسک کلر",
+            Sub(F)
+                Assert.Equal({"ابتدا باید بانک عهده انتخاب شود"}, Dialogs.Answering(Sub() J.Click(F, "btnLoad")))
+                Dim D = CType(Members.Field(F, "cmbDutyBank"), DevExpress.XtraEditors.ComboBoxEdit)
+                D.SelectedIndex = Enumerable.Range(0, D.Properties.Items.Count).Single(Function(I) D.Properties.Items(I).ToString = "بانك تجارت")
+                Dim C = CType(Members.Field(F, "txtDetailCode"), Control)
+                C.Text = "9412"
+                Members.Invoke(C, "OnLeave", EventArgs.Empty)
+                Assert.Equal("654321 123456", CType(Members.Field(F, "txtReciverAccountNo"), Control).Text & " " & CType(Members.Field(F, "txtReciverBranchCode"), Control).Text)
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(F, "btnLoad")))
+                Dim G = CType(Members.Field(F, "gridViewCheq"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRowCellValue(I, "CheqNo")) = "940101")
+                G.SetRowCellValue(Row, "SelectedRow", True)
+                G.SetRowCellValue(Row, "EconomicCode", "1234")
+                Dialogs.Answering(Of Form)(Sub() J.Click(F, "btnSave"),
+                    Sub(S)
+                        Dim Dlg = S.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(X) X.GetValue(S)).OfType(Of FileDialog).Single
+                        CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = Path
+                        CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
+                    End Sub)
+            End Sub)
+        Dim Due = DateConvert.NtoD(DateConvert.DtoN(Pub1.curDate) + 10).Replace("/", "").Substring(2)
+        Assert.Equal({"123456" & "0000654321" & "940101" & "12" & "00001234" & "18" & "0000000003000" & Due & "0001234567"}, IO.File.ReadAllLines(Path))
     End Sub
 End Class
