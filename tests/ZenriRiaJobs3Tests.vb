@@ -295,4 +295,20 @@ Public Class ZenriRiaJobs3Tests
         Dim Due = DateConvert.NtoD(DateConvert.DtoN(Pub1.curDate) + 10).Replace("/", "").Substring(2)
         Assert.Equal({"123456" & "0000654321" & "940101" & "12" & "00001234" & "18" & "0000000003000" & Due & "0001234567"}, IO.File.ReadAllLines(Path))
     End Sub
+
+    ' گزارش فروش - موجودی - جوایز for 1405 (the year typed): each good's sales in this month's column (3 x Z9401, 2 x Z9402), no prizes.
+    <Fact>
+    Public Sub SalesStockAndPrizesReportSetsTheSalesInTheirMonth()
+        SuppliedAndInvoiced()
+        Dim M = CInt(Pub1.curDate.Substring(5, 2))
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptGoodSalesStockPromotion)("گزارش فروش - موجودی - جوایز",
+            Sub(R)
+                Dim Y = CType(Members.Field(R, "comboBox1"), ComboBox)
+                Y.Text = "14"
+                Assert.Equal({"فرمت 4 رقمی سال وارد گردد"}, Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Y.Text = "1405"
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({"Z9401 : كالاي پخش يك 3 0", "Z9402 : كالاي پخش دو 2 0"}, Lines(Grid(R, "gridBatch"), "GoodName", "s" & M, "m" & M).OrderBy(Function(X) X))
+            End Sub)
+    End Sub
 End Class

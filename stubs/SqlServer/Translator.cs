@@ -295,7 +295,8 @@ class Translator
                 case K.Str:
                     bool asAlias = i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && ns[i - 1].T.Is("AS");
                     pieces.Add(("'" + t.V.Replace("'", "''") + "'" + (asAlias ? "" : " COLLATE TSQL"), 0)); break;
-                case K.Num: pieces.Add((t.V, 0)); break;
+                // A number compared with a function's result (SUBSTRING(StrDate, 6, 2) = 9) takes numeric affinity, so the text is converted as SQL Server does.
+                case K.Num: pieces.Add((i >= 3 && ns[i - 1].T != null && ns[i - 1].T.K == K.Op && ns[i - 1].T.V is "=" or "<>" or "!=" or "<" or ">" or "<=" or ">=" && ns[i - 2].Group && ns[i - 3].T != null && ns[i - 3].T.K is K.Word or K.Name ? "CAST(" + t.V + " AS NUMERIC)" : t.V, 0)); break;
                 case K.Blob: pieces.Add(("X'" + (t.V.Length % 2 == 1 ? "0" : "") + t.V + "'", 0)); break;
                 case K.Var:
                     if (inList && t.V.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase)) { itemOps++; itemCast = "decimal(38,0)"; }
