@@ -24,21 +24,6 @@ CREATE TABLE Idm_SupplyChain_TTAC_Receiving_Logs (
     DateTimeModified datetime NULL
 )
 GO
--- 003 TTAC: each warehouse voucher with its send log (none yet, or sent and not answered: ResponseResult null) and its warehouse's name.
-CREATE VIEW v_idm_supplychain_goodRecDelvH
-AS
-SELECT h.idRD, CAST(h.FinancYear AS int) AS FinancYear, h.TypeNo, h.RDNo, l.DateTimeCreated, l.DateTimeModified, l.ResponseMessage, l.ResponseResult, h.InvCode, v.InvName
-FROM GoodRecDlvH h
-LEFT JOIN Idm_SupplyChain_TTAC_Receiving_Logs l ON l.idRD = h.idRD
-LEFT JOIN Inventory v ON v.InvCode = h.InvCode
-GO
--- 003 TTAC: a warehouse voucher's lines with their header.
-CREATE VIEW Inv_grCompleteRecDlv3
-AS
-SELECT h.idRD, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, h.RDDate, h.StrDate, h.DetailCode, d.ItemRow, d.GoodCode, d.Amount, d.BatchNo, d.BatchYear
-FROM GoodRecDlvH h
-JOIN GoodRecDlv d ON d.idRD = h.idRD
-GO
 -- Persian (Shamsi) date text yyyy/mm/dd as a Gregorian (Miladi) date.
 CREATE FUNCTION dbo.StoM (@S nvarchar(10))
 RETURNS datetime

@@ -506,3 +506,19 @@ SELECT h.FinancYear, h.InvCode, d.GoodCode, CAST(ISNULL(b.ExpireType, 0) AS int)
 FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
 LEFT JOIN G_GoodBatch b ON b.FinancYear = ISNULL(d.BatchYear, h.FinancYear) AND b.GoodCode = d.GoodCode AND b.BatchNo = d.BatchNo
 GROUP BY h.FinancYear, h.InvCode, d.GoodCode, ISNULL(b.ExpireType, 0)
+GO
+-- 003 TTAC (here, after the vouchers' tables): each warehouse voucher with its send log (none yet, or sent and not answered: ResponseResult null) and its warehouse's name.
+CREATE VIEW v_idm_supplychain_goodRecDelvH
+AS
+SELECT h.idRD, CAST(h.FinancYear AS int) AS FinancYear, h.TypeNo, h.RDNo, l.DateTimeCreated, l.DateTimeModified, l.ResponseMessage, l.ResponseResult, h.InvCode, v.InvName
+FROM GoodRecDlvH h
+LEFT JOIN Idm_SupplyChain_TTAC_Receiving_Logs l ON l.idRD = h.idRD
+LEFT JOIN Inventory v ON v.InvCode = h.InvCode
+GO
+-- 003 TTAC: a warehouse voucher's lines with their header.
+CREATE VIEW Inv_grCompleteRecDlv3
+AS
+SELECT h.idRD, h.RDType, h.FinancYear, h.InvCode, h.RDNo, h.TypeNo, h.RDDate, h.StrDate, h.DetailCode, d.ItemRow, d.GoodCode, d.Amount, d.BatchNo, d.BatchYear
+FROM GoodRecDlvH h
+JOIN GoodRecDlv d ON d.idRD = h.idRD
+GO
