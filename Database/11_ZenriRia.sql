@@ -20,8 +20,34 @@ CREATE TABLE Idm_SupplyChain_TTAC_Receiving_Logs (
     FinancYear int NULL,
     TypeNo int NULL,
     EventId nvarchar(50) NULL,
-    ResponseResult int NULL
+    ResponseResult int NULL,
+    DateTimeModified datetime NULL
 )
+GO
+-- Persian (Shamsi) date text yyyy/mm/dd as a Gregorian (Miladi) date.
+CREATE FUNCTION dbo.StoM (@S nvarchar(10))
+RETURNS datetime
+AS
+BEGIN
+    RETURN DATEADD(day, dbo.DtoN(@S), '19710320')
+END
+GO
+-- The digits of a text as a number (the count in a unit's name such as 'بسته 12 عددی'); 0 where it has none.
+CREATE FUNCTION dbo.udf_GetNumeric (@S nvarchar(4000))
+RETURNS int
+AS
+BEGIN
+    DECLARE @i int, @r nvarchar(4000)
+    SET @i = 1
+    SET @r = ''
+    WHILE @i <= LEN(ISNULL(@S, ''))
+    BEGIN
+        IF CHARINDEX(SUBSTRING(@S, @i, 1), '0123456789') > 0
+            SET @r = @r + SUBSTRING(@S, @i, 1)
+        SET @i = @i + 1
+    END
+    RETURN CASE WHEN @r = '' THEN 0 ELSE CAST(@r AS int) END
+END
 GO
 CREATE TABLE Idm_SupplyChain_TTAC_Factor_Logs (
     TypeNo int NOT NULL,
@@ -31,6 +57,20 @@ CREATE TABLE Idm_SupplyChain_TTAC_Factor_Logs (
     ResponseMessage nvarchar(max) NULL,
     ResponseResult int NULL
 )
+GO
+-- The months of each financial year as day numbers (dbo.DtoN) and their length, which the centres' goal reports divide the month's goal by; 1405's months.
+CREATE TABLE A_MonthLimit (
+    FinancYear nvarchar(4) NOT NULL,
+    [Month] int NOT NULL,
+    StartDay int NOT NULL,
+    EndDay int NOT NULL,
+    Mlen int NOT NULL,
+    PRIMARY KEY (FinancYear, [Month])
+)
+GO
+INSERT INTO A_MonthLimit (FinancYear, [Month], StartDay, EndDay, Mlen) VALUES (N'1405', 1, 20090, 20120, 31), (N'1405', 2, 20121, 20151, 31), (N'1405', 3, 20152, 20182, 31),
+    (N'1405', 4, 20183, 20213, 31), (N'1405', 5, 20214, 20244, 31), (N'1405', 6, 20245, 20275, 31), (N'1405', 7, 20276, 20305, 30), (N'1405', 8, 20306, 20335, 30),
+    (N'1405', 9, 20336, 20365, 30), (N'1405', 10, 20366, 20395, 30), (N'1405', 11, 20396, 20425, 30), (N'1405', 12, 20426, 20454, 29)
 GO
 CREATE TABLE R_ClearBank (
     Code nvarchar(2) NOT NULL,
@@ -630,6 +670,9 @@ BEGIN
         INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BaseItemID, BaseItemRow, BatchNo, BatchYear)
         SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, b.ItemRow, b.GoodCode, b.Amount, b.Fee, b.Amount * b.Fee, 1801, @FinancYear, @OkNo, b.Id, b.ItemRow, ISNULL(b.BatchNo, 0), ISNULL(b.BatchYear, @FinancYear)
         FROM GoodRDBase b WHERE b.TypeNo = 1801 AND b.FinancYear = @FinancYear AND b.RDBaseNo = @OkNo
+        -- each invoice line keeps the delivery line it went out on (the supplier summary reads the sales through it)
+        UPDATE FactItem1 SET RD_UID = (SELECT d.RD_UID FROM GoodRecDlv d WHERE d.idRD = @idRD AND d.ItemRow = FactItem1.FactRowId AND d.GoodCode = FactItem1.GoodCode)
+        WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         UPDATE Fact SET BaseTypeNo = 1803, BaseYear = @FinancYear, BaseNo = @RDNo WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
         IF EXISTS (SELECT 1 FROM S_SalesPromotion WHERE OrderOkID = @InidBase AND FactNo = @FactNo AND ISNULL(GoodCode, '') <> '' AND ProQty > 0)
         BEGIN
@@ -985,3 +1028,102 @@ BEGIN
     ELSE
         SET @OK = 1
 END
+GO
+-- 011 delay and early payment report (FrmRptSalesPayment): the customer groups ticked (CompanyPersonIdent.EMail).
+CREATE TYPE dbo.CustGroup AS TABLE (GName nvarchar(200) NULL)
+GO
+-- FrmRptSalesPayment: the sales invoices dated @BegDate..@EndDate (at centre @InvCode, of customer @DetailDesc1, visitor @DetailDesc2, number @FactNo
+-- where given; of customers of the groups in @Email where any), a row per receipt against the invoice (typeid 0: its cheque's or receipt's date
+-- CheqDate and amount rowPrice) and a row of what is still owed on it (typeid 1: MandehPrice as of today, NDate). Desc1 is the invoice's credit
+-- days; the screen works out Creditdays and CalAmount.
+CREATE PROCEDURE dbo.S_GetSalesPayment @BegDate nvarchar(10), @EndDate nvarchar(10), @InvCode nvarchar(10), @DetailDesc1 nvarchar(20), @DetailDesc2 nvarchar(20),
+    @FactNo nvarchar(20), @Email dbo.CustGroup READONLY
+AS
+BEGIN
+    DECLARE @NDate int
+    SET @NDate = dbo.SDateN(GETDATE())
+    DECLARE @F TABLE (FinancYear nvarchar(4), FactNo int, FactDate int, StrDate nvarchar(10), InvCode int, DetailCode1 int, DetailCode2 int, FactPrice float, Desc1 int, Paid float)
+    INSERT INTO @F (FinancYear, FactNo, FactDate, StrDate, InvCode, DetailCode1, DetailCode2, FactPrice, Desc1, Paid)
+    SELECT f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, f.DetailCode2, f.FactPrice, ISNULL(f.creditDays, 0),
+           ISNULL((SELECT SUM(i.RowPrice) FROM RecPayItem i WHERE i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo), 0)
+    FROM Fact f LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = f.DetailCode1
+    WHERE f.TypeNo = 12 AND f.StrDate BETWEEN @BegDate AND @EndDate AND (@InvCode IS NULL OR f.InvCode = @InvCode) AND (@DetailDesc1 IS NULL OR f.DetailCode1 = @DetailDesc1)
+      AND (@DetailDesc2 IS NULL OR f.DetailCode2 = @DetailDesc2) AND (@FactNo IS NULL OR f.FactNo = @FactNo)
+      AND (NOT EXISTS (SELECT 1 FROM @Email) OR c.EMail IN (SELECT GName FROM @Email))
+    -- the rows go out from a declared table, so each column keeps its type when no row has a value in it (an invoice without receipts)
+    DECLARE @R TABLE (typeid int, FinancYear nvarchar(4), FactNo int, FactDate int, StrDate nvarchar(10), InvCode int, DetailCode1 int, DetailDesc1 nvarchar(200), DetailCode2 int,
+        DetailDesc2 nvarchar(200), FactPrice float, Desc1 int, DevID int, ReceiveNo int, CheqNo bigint, CheqDate int, StrCheqDate nvarchar(10), rowPrice float, MandehPrice bigint,
+        NDate int, Creditdays int, CalAmount float)
+    INSERT INTO @R
+    SELECT 0 AS typeid, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc AS DetailDesc1, f.DetailCode2, d2.DetailAccDesc AS DetailDesc2,
+           f.FactPrice, f.Desc1, CAST(r.DevID AS int) AS DevID, r.ReceiveNo, r.CheqNo, ISNULL(r.cheqDate, r.ReceiveDate) AS CheqDate, ISNULL(r.strCheqDate, r.StrReceiveDate) AS StrCheqDate,
+           CAST(i.RowPrice AS float) AS rowPrice, CAST(0 AS bigint) AS MandehPrice, @NDate AS NDate, 0 AS Creditdays, CAST(0 AS float) AS CalAmount
+    FROM @F f JOIN RecPayItem i ON i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo JOIN RecPay r ON r.idRP = i.idRP
+    LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
+    UNION ALL
+    SELECT 1, f.FinancYear, f.FactNo, f.FactDate, f.StrDate, f.InvCode, f.DetailCode1, d1.DetailAccDesc, f.DetailCode2, d2.DetailAccDesc,
+           f.FactPrice, f.Desc1, CAST(NULL AS int), CAST(NULL AS int), CAST(NULL AS bigint), CAST(NULL AS int), CAST(NULL AS nvarchar(10)),
+           CAST(0 AS float), CAST(f.FactPrice - f.Paid AS bigint), @NDate, 0, CAST(0 AS float)
+    FROM @F f LEFT JOIN A_DetailAccIdent d1 ON d1.DetailAccCode = f.DetailCode1 LEFT JOIN A_DetailAccIdent d2 ON d2.DetailAccCode = f.DetailCode2
+    WHERE f.FactPrice - f.Paid > 0
+    SELECT * FROM @R
+END
+GO
+-- FrmRptSalesPayment, by customer: the same invoices, what was received on them and what is owed; the early-payment discount (@TajilPer a month on
+-- what was received before the due date, the invoice's date plus its credit days) and the delay charge (@TakhirPer a month on what was received, or
+-- is still owed today, more than @DaysTakhir days after the due date).
+CREATE PROCEDURE dbo.S_GetSalesPaymentDetail @BegDate nvarchar(10), @EndDate nvarchar(10), @InvCode nvarchar(10), @DetailDesc1 nvarchar(20), @DetailDesc2 nvarchar(20),
+    @FactNo nvarchar(20), @Email dbo.CustGroup READONLY, @TajilPer float, @TakhirPer float, @DaysTakhir int
+AS
+BEGIN
+    DECLARE @NDate int
+    SET @NDate = dbo.SDateN(GETDATE())
+    DECLARE @F TABLE (FinancYear nvarchar(4), FactNo int, DetailCode1 int, FactPrice float, Due int, Paid float)
+    INSERT INTO @F (FinancYear, FactNo, DetailCode1, FactPrice, Due, Paid)
+    SELECT f.FinancYear, f.FactNo, f.DetailCode1, f.FactPrice, f.FactDate + ISNULL(f.creditDays, 0),
+           ISNULL((SELECT SUM(i.RowPrice) FROM RecPayItem i WHERE i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo), 0)
+    FROM Fact f LEFT JOIN CompanyPersonIdent c ON c.CompanyCode = f.DetailCode1
+    WHERE f.TypeNo = 12 AND f.StrDate BETWEEN @BegDate AND @EndDate AND (@InvCode IS NULL OR f.InvCode = @InvCode) AND (@DetailDesc1 IS NULL OR f.DetailCode1 = @DetailDesc1)
+      AND (@DetailDesc2 IS NULL OR f.DetailCode2 = @DetailDesc2) AND (@FactNo IS NULL OR f.FactNo = @FactNo)
+      AND (NOT EXISTS (SELECT 1 FROM @Email) OR c.EMail IN (SELECT GName FROM @Email))
+    DECLARE @P TABLE (DetailCode1 int, Received float, Owed float, Days int)
+    INSERT INTO @P (DetailCode1, Received, Owed, Days)
+    SELECT f.DetailCode1, i.RowPrice, 0, ISNULL(r.cheqDate, r.ReceiveDate) - f.Due
+    FROM @F f JOIN RecPayItem i ON i.RPCode = 1 AND i.BaseTypeNo = 12 AND i.BaseYear = f.FinancYear AND i.BaseNo = f.FactNo JOIN RecPay r ON r.idRP = i.idRP
+    INSERT INTO @P (DetailCode1, Received, Owed, Days)
+    SELECT f.DetailCode1, 0, f.FactPrice - f.Paid, @NDate - f.Due FROM @F f WHERE f.FactPrice - f.Paid > 0
+    SELECT s.DetailCode1, d.DetailAccDesc AS DetailDesc1, s.CountFact, s.FactPrice, s.Paid, s.FactPrice - s.Paid AS MandehPrice, p.TajilPrice, p.TakhirPrice, p.TakhirPrice - p.TajilPrice AS CalAmount
+    FROM (SELECT DetailCode1, COUNT(*) AS CountFact, SUM(FactPrice) AS FactPrice, SUM(Paid) AS Paid FROM @F GROUP BY DetailCode1) s
+    JOIN (SELECT DetailCode1, CAST(ROUND(SUM(CASE WHEN Received > 0 AND Days < 0 THEN -Days / 30.0 * @TajilPer * Received ELSE 0 END), 0) AS float) AS TajilPrice,
+                 CAST(ROUND(SUM(CASE WHEN Days > @DaysTakhir THEN (Days - @DaysTakhir) / 30.0 * @TakhirPer * (Received + Owed) ELSE 0 END), 0) AS float) AS TakhirPrice
+          FROM @P GROUP BY DetailCode1) p ON p.DetailCode1 = s.DetailCode1
+    LEFT JOIN A_DetailAccIdent d ON d.DetailAccCode = s.DetailCode1
+END
+GO
+-- 011 stock of a distribution centre (FrmRptStockQty, the order's detail): of year @FinancYear up to day @BaseDate, goods like @GoodCode at centre @InvCode
+-- (0 all), by centre, good and batch: the stock its vouchers leave and, with @Block 1, what approved orders not yet invoiced hold of it (BlockAmount;
+-- with @LogicalDay over 0 only the orders of its last @LogicalDay days).
+CREATE FUNCTION dbo.i_stock_batch (@FinancYear nvarchar(5), @BaseDate int, @GoodCode nvarchar(30), @InvCode int, @Block int, @LogicalDay int)
+RETURNS @S TABLE (InvCode int, GoodCode nvarchar(30), BatchNo int, BatchYear nvarchar(4), stock float, BlockAmount float)
+AS
+BEGIN
+    INSERT INTO @S (InvCode, GoodCode, BatchNo, BatchYear, stock, BlockAmount)
+    SELECT InvCode, GoodCode, BatchNo, BatchYear, SUM(stock), SUM(BlockAmount)
+    FROM (SELECT h.InvCode, d.GoodCode, ISNULL(d.BatchNo, 0) AS BatchNo, ISNULL(d.BatchYear, h.FinancYear) AS BatchYear, (-2 * h.RDType + 3) * d.Amount AS stock, 0 AS BlockAmount
+          FROM GoodRecDlvH h JOIN GoodRecDlv d ON d.idRD = h.idRD
+          WHERE h.FinancYear = RTRIM(@FinancYear) AND h.RDDate <= @BaseDate AND d.GoodCode LIKE @GoodCode AND (@InvCode = 0 OR h.InvCode = @InvCode)
+          UNION ALL
+          SELECT v.InvCode, v.GoodCode, ISNULL(v.BatchNo, 0), ISNULL(v.BatchYear, v.FinancYear), 0, v.Amount
+          FROM GoodRDBaseV v
+          WHERE @Block = 1 AND v.TypeNo = 1801 AND v.CompFlag = 0 AND v.FinancYear = RTRIM(@FinancYear) AND v.GoodCode LIKE @GoodCode AND (@InvCode = 0 OR v.InvCode = @InvCode)
+            AND (ISNULL(@LogicalDay, 0) <= 0 OR v.BaseDate > @BaseDate - @LogicalDay)) s
+    GROUP BY InvCode, GoodCode, BatchNo, BatchYear
+    RETURN
+END
+GO
+-- The same at centre @InvCode, with what approved orders hold (the order's detail in the sales manager).
+CREATE FUNCTION dbo.I_Stock_batchOverInv (@FinancYear nvarchar(5), @BaseDate int, @InvCode int)
+RETURNS TABLE
+AS
+RETURN (SELECT * FROM dbo.i_stock_batch(@FinancYear, @BaseDate, '%', @InvCode, 1, 0))
+GO

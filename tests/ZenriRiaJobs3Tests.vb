@@ -1,0 +1,314 @@
+Imports JMPUB
+Imports Xunit
+Imports ZenriRia
+Imports ZenriRia.DistributionSystem.Sales
+Imports J = Tests.ZenriRiaJobsTests
+
+' The C# parts, continued: sending to the statistics service (003), the report screens (011), the clearing disk (001), the print count (010).
+Public Class ZenriRiaJobs3Tests
+    ' مديريت فروش, "سامانه تیتک / ارسال حواله ها": the invoice's delivery (1803), with Z9401 whose IRC and GTIN the good keeps, goes to the TTAC stand-in at the
+    ' address the setting gives (the good's batch 0 with its expiry date, as the batch screen keeps it); its log keeps the event's id and awaits the service's answer, and the count sent is told.
+    <Fact>
+    Public Sub DeliveryIsSentToTheStatisticsService()
+        NoReceipt()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'Z9401' Insert Into GoodCompInfo (GoodCode, OtherT6, OtherT7) Values (N'Z9401', N'06260001000011', N'1234567890123456')" &
+                                     " Delete From G_GoodBatch Where GoodCode = N'Z9401' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc, UK_strExpireDate) Values (N'1405', N'Z9401', 0, N'-', N'2028/06/30')" &
+                                     " Update Inventory Set Cardnobranch = N'6260001000028' Where InvCode = 1 Update CompanyPersonIdent Set Spec37 = N'6260001000035' Where CompanyCode = 9401"))
+        J.Invoiced()
+        Dim Said As List(Of String) = Nothing
+        J.Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                Dim W = CType(Members.Field(M, "backgroundWorker1"), ComponentModel.BackgroundWorker)
+                Said = Dialogs.Answering(Sub()
+                                             J.Click(M, "radMenuItem29")
+                                             Dim Until = Now.AddSeconds(60)
+                                             Do While W.IsBusy AndAlso Now < Until
+                                                 Application.DoEvents() : Threading.Thread.Sleep(50)
+                                             Loop
+                                         End Sub)
+            End Sub)
+        Assert.Equal({"تعداد 1 فاکتور با موفقیت در سامانه ثبت گردید"}, Said)
+        Assert.Equal({"1803 36 -1"}, J.Rows("Select l.TypeNo, Len(l.EventId), IsNull(l.ResponseResult, -1) From Idm_SupplyChain_TTAC_Receiving_Logs l Join GoodRecDlvH h On h.idRD = l.idRD Where h.DetailCode = 9401"))
+    End Sub
+
+    ' ZenriRiaJobsTests' parties and 9401's invoice of 7000 (3 x Z9401, 2 x Z9402); 9401 in customer group "گروه آزمون"; a cheque of 3000 (940101) received from him
+    ' against the invoice, due in ten days, in its first state (as the receipt screen keeps it); returns the invoice's number.
+    Private Shared Function InvoicedAndPartPaid() As Integer
+        NoReceipt()
+        Ui.Run(Sub() SQLLib.ExecuteX("Update CompanyPersonIdent Set EMail = N'گروه آزمون' Where CompanyCode = 9401"))
+        Dim No = J.Invoiced()
+        Ui.Run(Sub()
+                   Dim N = DateConvert.DtoN(Pub1.curDate)
+                   SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
+                                   " Values (N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
+                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 1, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 1 And ReceiveNo = 9401" &
+                                   " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 1 And ReceiveNo = 9401")
+               End Sub)
+        Return No
+    End Function
+
+    ' ZenriRiaJobsTests' parties, without the cheque InvoicedAndPartPaid receives (which would fall on the next invoice of the same number).
+    Private Shared Sub NoReceipt()
+        J.Parties()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 1 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 1 Delete From RecPay Where ReceiveNo = 9401 And DevID = 1"))
+    End Sub
+
+    ' A grid's rows as the named cells' values (amounts to two places) joined by spaces.
+    Private Shared Function Lines(ByVal G As Janus.Windows.GridEX.GridEX, ParamArray Cols() As String) As String()
+        Return Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", Cols.Select(Function(C) G.GetRow(I).Cells(C).Value).Select(Function(V) Convert.ToString(If(TypeOf V Is Double, Math.Round(CDbl(V), 2), V))))).ToArray
+    End Function
+
+    ' گزارش تاخیر و تعجیل over the working day, group "گروه آزمون" ticked, 2% a month for delay: 9401's invoice with the cheque received on it (due 10 days after
+    ' the invoice, so a charge of 10/30 x 2% x 3000 = 20) and the 4000 still owed; by customer, 7000 sold, 3000 received, 4000 owed.
+    <Fact>
+    Public Sub DelayAndEarlyPaymentReportListsTheInvoicesReceiptsAndWhatIsOwed()
+        Dim No = InvoicedAndPartPaid()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesPayment)("گزارش تاخیر و تعجیل",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "txtTakhir"), Control).Text = "2"
+                Dim G = CType(Members.Field(R, "gridInv"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"گروه آزمون"}, Lines(G, "email"))
+                G.GetRow(0).Cells(0).Value = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({No & " 0 940101 3000 10 20", No & " 1  0 0 0"}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "CheqNo", "rowPrice", "Creditdays", "CalAmount"))
+                Assert.Equal({"9401 7000 3000 4000"}, Lines(CType(Members.Field(R, "gridRaas"), Janus.Windows.GridEX.GridEX), "DetailCode1", "FactPrice", "Paid", "MandehPrice"))
+            End Sub)
+    End Sub
+
+    ' گزارش تاخیر و تعجیل with "no cheque" ticked, for an invoice nothing was received on: its 7000 owed, due on its own date.
+    <Fact>
+    Public Sub DelayReportTakesAnInvoiceWithoutReceipts()
+        NoReceipt()
+        Dim No = J.Invoiced()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesPayment)("گزارش تاخیر و تعجیل",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "ChkNoCheq"), CheckBox).Checked = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({No & " 1 7000 " & Pub1.curDate}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "MandehPrice", "StrCheqDate"))
+            End Sub)
+    End Sub
+
+    ' گزارش اهداف مراکز for this month of 1405: centre 1's goals (2,600,000 of sales and 1,300,000 collected in a month of 30 days, by the day over 26 days; entered
+    ' as data, no screen keeps them) against today's invoice of 7000 and the 3000 received on it.
+    <Fact>
+    Public Sub CentreGoalsReportSetsTheMonthsSalesAndReceiptsAgainstTheGoals()
+        InvoicedAndPartPaid()
+        Dim Month = CInt(Pub1.curDate.Substring(5, 2))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 112 Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, ItemDesc1) Values (112, N'1405', " & Month & ", 1, N'1', 2600000, N'1300000')"))
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptGoalOverInv)("گزارش اهداف مراکز",
+            Sub(R)
+                CType(Members.Field(R, "txtD"), Control).Text = CStr(Month)
+                CType(Members.Field(R, "txtM"), Control).Text = "1405"
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({"1 7000 3000 100000 50000 7000 3000 2600000 1300000"}, Lines(CType(Members.Field(R, "gridEX1"), Janus.Windows.GridEX.GridEX), "InvCode", "CurPrice", "CurPay", "SalesGoalDaily", "VosolGoalDaily", "Price", "Pay", "SalesGoal", "VosolGoal"))
+            End Sub)
+    End Sub
+
+    ' گزارش کلی مالی و خزانه, the received cheques' device ticked, by their last state: the cheque received against 9401's invoice, still being collected.
+    <Fact>
+    Public Sub FinanceReportListsTheChequeReceivedOnTheInvoice()
+        InvoicedAndPartPaid()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Payment.FrmRptPaymentAll)("گزارش کلی مالی و خزانه",
+            Sub(R)
+                Dim D = CType(Members.Field(R, "gridChequeDev"), Janus.Windows.GridEX.GridEX)
+                D.Row = 0
+                D.GetRow(Enumerable.Range(0, D.RowCount).Single(Function(I) CInt(D.GetRow(I).Cells("DevId").Value) = 1)).Cells(0).Value = True
+                CType(Members.Field(R, "rdbLastStatus"), RadioButton).Checked = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({"940101 مشتري پخش 3000 در جريان وصول"}, Lines(CType(Members.Field(R, "gridCheque"), Janus.Windows.GridEX.GridEX), "CheqNo", "CustName", "Price", "LastStatusName"))
+            End Sub)
+    End Sub
+
+    ' 9401's invoice (3 x Z9401 for 3000, 2 x Z9402 for 4000) with its goods in group 9431 of supplier 9431 (class 95), priced on the price list from
+    ' 1405/01/01 (buying 800 / 1600, selling 1000 / 2000), 10 x Z9401 received at centre 1 before it; the sale delivery's type (1803) defined, as the
+    ' voucher types screen keeps it.
+    Private Shared Sub SuppliedAndInvoiced()
+        NoReceipt()
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 9431) Delete From GoodRecDlvH Where RDType = 1 And RDNo = 9431" &
+                                     " Delete From GoodPriceType Where PId = 9431 Delete From GoodPriceTypeH Where PId = 9431 Delete From GoodGroup Where GID = 9431" &
+                                     " Delete From CompanyPersonIdent Where CompanyCode = 9431 Delete From A_DetailAccIdent Where DetailAccCode = 9431 Delete From GoodRDType Where RecDlvType = 1803" &
+                                     " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 95) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'تامين كنندگان پخش', 11)" &
+                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9431, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9431)" &
+                                     " Insert Into GoodGroup (GID, GName, Capacity) Values (9431, N'گروه پخش', 9431) Update Good Set GID = 9431, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
+                                     " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1803, N'حواله فروش پخش', 2)" &
+                                     " Insert Into GoodPriceTypeH (PId, FromDate) Values (9431, " & DateConvert.DtoN("1405/01/01") & ")" &
+                                     " Insert Into GoodPriceType (PId, GoodCode, Pfprice, Psprice) Values (9431, N'Z9401', 800, 1000), (9431, N'Z9402', 1600, 2000)" &
+                                     " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode) Values (1, N'1405', 1, 9431, 101, " & DateConvert.DtoN("1405/01/11") & ", N'1405/01/11', 9431)" &
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear) Select idRD, 1, N'1405', 1, 9431, 1, N'Z9401', 10, 800, 8000, 0, N'1405' From GoodRecDlvH Where RDType = 1 And RDNo = 9431"))
+        J.Invoiced()
+    End Sub
+
+    ' Report Button of the "پخش" tab over the working day: its dates set, any other input given by Input, "show" (btnOk) clicked without a message; then Check.
+    Private Shared Sub Report(Of T As Form)(ByVal Button As String, ByVal Input As Action(Of T), ByVal Check As Action(Of T))
+        J.Screen(Of T)(Button,
+            Sub(R)
+                For Each D In {"startdate", "enddate"}
+                    Dim F = GetType(T).GetField(D, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    If F IsNot Nothing Then CType(F.GetValue(R), JALNETIXCalendar).TextDate = Pub1.curDate
+                Next
+                Input(R)
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Check(R)
+            End Sub)
+    End Sub
+
+    Private Shared Function Grid(ByVal F As Form, ByVal Name As String) As Janus.Windows.GridEX.GridEX
+        Return CType(Members.Field(F, Name), Janus.Windows.GridEX.GridEX)
+    End Function
+
+    ' فروش مراکز توزیع: centre 1's one invoice of 5 goods for 7000, all of the day's sales.
+    <Fact>
+    Public Sub CentresSalesReportSumsTheInvoice()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptSalesOverInv)("فروش مراکز توزیع", Sub(R) Return,
+            Sub(R) Assert.Equal({"1 1 5 7000 100"}, Lines(Grid(R, "gridInv"), "InvCode", "CountFact", "SumAmount", "SumPrice", "SalePer")))
+    End Sub
+
+    ' گزارش فروش کالا: each good sold with its supplier, Z9402 (4000) ranked above Z9401 (3000) by price.
+    <Fact>
+    Public Sub GoodsSalesReportRanksTheGoodsSold()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptProductSales)("گزارش فروش کالا", Sub(R) Return,
+            Sub(R) Assert.Equal({"Z9401 9431 3 3000 2", "Z9402 9431 2 4000 1"}, Lines(Grid(R, "gridEX2"), "GoodCode", "Capacity", "SumAmount", "SumPrice", "RankPrice").OrderBy(Function(X) X)))
+    End Sub
+
+    ' گزارش فروش و موجودی در سطح مراکز و کالا: centre 1 sold 7000 and holds 7 x Z9401 bought at 800.
+    <Fact>
+    Public Sub CentresSalesAndStockReportSumsTheSalesAndTheStock()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesAndStockOnInvCode)("گزارش فروش و موجودی در سطح مراکز و کالا", Sub(R) Return,
+            Sub(R) Assert.Equal({"1 7000 5600"}, Lines(Grid(R, "gridBasket"), "InvCode", "SumPrice", "StockBuyPrice")))
+    End Sub
+
+    ' کاردکس تعدادی و ریالی: Z9401 delivered on its sale (1803), 3 for 3000.
+    <Fact>
+    Public Sub KardexShowsTheSaleDelivery()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Stock.FrmStockTransaction)("کاردکس تعدادی و ریالی", Sub(R) Return,
+            Sub(R) Assert.Contains("Z9401 -3 -3000", Lines(Grid(R, "gridBasket"), "GoodCode", "Stock1803", "Price1803")))
+    End Sub
+
+    ' گزارش موجودی - جوایز - فروش, all goods: each good's supplier, its sales over the day and its stock.
+    <Fact>
+    Public Sub StockPrizesAndSalesReportListsEachGoodsSales()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptPromotionAndSales)("گزارش موجودی - جوایز - فروش", Sub(R) CType(Members.Field(R, "rdbAll"), RadioButton).Checked = True,
+            Sub(R) Assert.Equal({"9431 Z9401 3 3000 7", "9431 Z9402 2 4000 -2"}, Lines(Grid(R, "gridLine"), "DetailAccCode", "goodcode", "sAmount", "sPrice", "stock").OrderBy(Function(X) X)))
+    End Sub
+
+    ' گزارش گردش کالا of Z9401: the centre it moved at (its receipt and its sale delivery).
+    <Fact>
+    Public Sub GoodsMovementReportListsTheCentreItMovedAt()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptGoodTrans)("گزارش گردش کالا", Sub(R) CType(Members.Field(R, "ucProd"), UCSelector).ID = "Z9401",
+            Sub(R) Assert.Equal({"1"}, Lines(Grid(R, "gridInv"), "InvCode")))
+    End Sub
+
+    ' گزارش خرید و فروش ماهیانه: this month's sales of each good and the 10 x Z9401 bought in the first month.
+    <Fact>
+    Public Sub MonthlyReportSetsEachGoodsSalesInItsMonth()
+        SuppliedAndInvoiced()
+        Dim M = Pub1.curDate.Substring(5, 2)
+        Report(Of ZenriRia.DistributionSystem.Reports.Stock.FrmRptSaleAndBuyOverMonth)("گزارش خرید و فروش ماهیانه", Sub(R) Return,
+            Sub(R) Assert.Equal({"Z9401 3 3000 10", "Z9402 2 4000 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "SumAmount" & M, "SumPrice" & M, "BuyAmount01").OrderBy(Function(X) X)))
+    End Sub
+
+    ' موجودی مرکز توزیع: centre 1's row double-clicked lists its goods with their stock (7 x Z9401 left; 2 x Z9402 delivered without a receipt).
+    <Fact>
+    Public Sub CentresStockListsItsGoods()
+        SuppliedAndInvoiced()
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Stock.FrmRptStockQty)("موجودی مرکز توزیع",
+            Sub(R)
+                Dim G = Grid(R, "gridInv")
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CInt(G.GetRow(I).Cells("InvCode").Value) = 1)
+                Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, G.Row))))
+                Assert.Equal({"Z9401 7 0", "Z9402 -2 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "stock", "BlockAmount").Where(Function(X) X.StartsWith("Z94")).OrderBy(Function(X) X))
+            End Sub)
+    End Sub
+
+    ' گزارش کلی تامین کنندگان over the working day: supplier 9431's sales of the goods of his batches received (3 x Z9401 for 3000) and his stock (7 x Z9401).
+    <Fact>
+    Public Sub SuppliersReportSumsTheSalesOfTheGoodsReceivedFromHim()
+        SuppliedAndInvoiced()
+        Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptTotalSupplier)("گزارش کلی تامین کنندگان", Sub(R) Return,
+            Sub(R) Assert.Equal({"9431 3000 3000 7"}, Lines(Grid(R, "gridProd"), "DetailAccCode", "SalesPriceA", "SumSalesPrice", "StockA")))
+    End Sub
+
+    ' آنالیز فروش و وصول روزانه, centre 1 ticked: the day's invoice (7000), 1 x Z9401 returned on it (مدیریت فاکتورهای برگشتی) and the cheque received on it (3000).
+    <Fact>
+    Public Sub DailySalesReportSetsTheDaysSalesReturnsAndReceipts()
+        InvoicedAndPartPaid()
+        J.Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() J.Click(H, "radMenuItem2"),
+                    Sub(E)
+                        CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
+                        CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
+                        Dim G = Grid(E, "gridFactProd")
+                        G.GetRow(Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")).Cells("RetQty").Value = 1
+                        Assert.Empty(Dialogs.Answering(Sub() J.Click(E, "btnCheck")))
+                        Dialogs.Answering(Of FrmConfirmFactReturn)(Sub() J.Click(E, "btnOk"), Sub(F) Dialogs.Answering(Sub() J.Click(F, "btnOk")))
+                    End Sub)
+            End Sub)
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptSaleDaily)("آنالیز فروش و وصول روزانه",
+            Sub(R)
+                Dim C = CType(Members.Field(R, "cmbInv"), Telerik.WinControls.UI.RadCheckedDropDownList)
+                C.SetItemChecked(Enumerable.Range(0, C.Items.Count).Single(Function(I) CInt(CType(C.Items(I), DataRowView)("InvCode")) = 1), True)
+            End Sub,
+            Sub(R) Assert.Equal({Pub1.curDate & " 7000 -1000 6000 100 3000"}, Lines(Grid(R, "gridInv"), "StrDate", "Price", "RetPrice", "SumPrice", "RetPer", "VPrice")))
+    End Sub
+
+    ' ساخت دیسک کلر (دريافت و پرداخت) for the Tejarat duty bank: loading before a duty bank is chosen is refused; depositor 9412 typed (his account and branch
+    ' found), the cheque received on 9401's invoice loaded, ticked, its branch code typed and saved: the clearing file holds its fixed-width line.
+    <Fact>
+    Public Sub ClearingDiskWritesTheTickedChequesLine()
+        InvoicedAndPartPaid()
+        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i23-Cftb.dat")
+        IO.File.Delete(Path)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_BankAccount Where DetailAccCode = 9412 Delete From A_DetailAccIdent Where DetailAccCode = 9412" &
+                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9412, N'شركت پخش') Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9412, N'654321', N'123456')"))
+        MainTests.FromRibbon("دريافت و پرداخت", "ساخت دیسک کلر",
+            Sub(F)
+                Assert.Equal({"ابتدا باید بانک عهده انتخاب شود"}, Dialogs.Answering(Sub() J.Click(F, "btnLoad")))
+                Dim D = CType(Members.Field(F, "cmbDutyBank"), DevExpress.XtraEditors.ComboBoxEdit)
+                D.SelectedIndex = Enumerable.Range(0, D.Properties.Items.Count).Single(Function(I) D.Properties.Items(I).ToString = "بانك تجارت")
+                Dim C = CType(Members.Field(F, "txtDetailCode"), Control)
+                C.Text = "9412"
+                Members.Invoke(C, "OnLeave", EventArgs.Empty)
+                Assert.Equal("654321 123456", CType(Members.Field(F, "txtReciverAccountNo"), Control).Text & " " & CType(Members.Field(F, "txtReciverBranchCode"), Control).Text)
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(F, "btnLoad")))
+                Dim G = CType(Members.Field(F, "gridViewCheq"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRowCellValue(I, "CheqNo")) = "940101")
+                G.SetRowCellValue(Row, "SelectedRow", True)
+                G.SetRowCellValue(Row, "EconomicCode", "1234")
+                Dialogs.Answering(Of Form)(Sub() J.Click(F, "btnSave"),
+                    Sub(S)
+                        Dim Dlg = S.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(X) X.GetValue(S)).OfType(Of FileDialog).Single
+                        CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = Path
+                        CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
+                    End Sub)
+            End Sub)
+        Dim Due = DateConvert.NtoD(DateConvert.DtoN(Pub1.curDate) + 10).Replace("/", "").Substring(2)
+        Assert.Equal({"123456" & "0000654321" & "940101" & "12" & "00001234" & "18" & "0000000003000" & Due & "0001234567"}, IO.File.ReadAllLines(Path))
+    End Sub
+
+    ' گزارش فروش - موجودی - جوایز for 1405 (the year typed): each good's sales in this month's column (3 x Z9401, 2 x Z9402), no prizes.
+    <Fact>
+    Public Sub SalesStockAndPrizesReportSetsTheSalesInTheirMonth()
+        SuppliedAndInvoiced()
+        Dim M = CInt(Pub1.curDate.Substring(5, 2))
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptGoodSalesStockPromotion)("گزارش فروش - موجودی - جوایز",
+            Sub(R)
+                Dim Y = CType(Members.Field(R, "comboBox1"), ComboBox)
+                Y.Text = "14"
+                Assert.Equal({"فرمت 4 رقمی سال وارد گردد"}, Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Y.Text = "1405"
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({"Z9401 : كالاي پخش يك 3 0", "Z9402 : كالاي پخش دو 2 0"}, Lines(Grid(R, "gridBatch"), "GoodName", "s" & M, "m" & M).OrderBy(Function(X) X))
+            End Sub)
+    End Sub
+End Class
