@@ -46,7 +46,7 @@ Public Class BuyJobsTests
         End Sub)
     End Sub
 
-    ' The barcode list of the checked supplier's goods that have a picture (the picture entered on the goods screen): read on refresh.
+    ' The barcode list of the checked supplier's goods that have a picture (the picture entered on the goods screen): read on refresh, each with its barcode drawn.
     <Fact>
     Public Sub BarcodeListShowsTheSuppliersGoodsWithPictures()
         Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodPicture (GoodCode, Pictures) Values (N'9801', 0x89504E47)"))
@@ -56,6 +56,11 @@ Public Class BuyJobsTests
             Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdRefresh")))
             Dim G = CType(AssetJobsTests.Box(Of DevExpress.XtraGrid.GridControl)(F, "MGrid").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
             Assert.Equal({"9801 كالاي بخشنامه الف عدد"}, Enumerable.Range(0, G.RowCount).Select(Function(R) G.GetRowCellValue(R, "GoodCode") & " " & G.GetRowCellValue(R, "GoodName") & " " & G.GetRowCellValue(R, "CountUnit")).ToArray)
+            ' its barcode is drawn in the barcode column of the list shown
+            Dim T = AssetJobsTests.Box(Of DevExpress.XtraGrid.GridControl)(F, "MGrid").Controls.OfType(Of DataGridView).First
+            Dim Img = TryCast(T.Rows(0).Cells(T.Columns.Cast(Of DataGridViewColumn).Single(Function(C) C.HeaderText = "بارکد").Index).Value, Drawing.Bitmap)
+            Assert.NotNull(Img)
+            Assert.Contains(Enumerable.Range(0, Img.Width).Select(Function(X) Img.GetPixel(X, Img.Height \ 2).GetBrightness), Function(L) L < 0.2)
         End Sub)
     End Sub
 End Class

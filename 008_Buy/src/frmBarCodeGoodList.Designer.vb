@@ -64,6 +64,7 @@ Partial Class frmBarCodeGoodList
         Me.TileViewColumn9 = New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn()
         Me.TileViewColumn10 = New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn()
         Me.TileViewColumn11 = New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn()
+        Me.RepositoryItemPictureEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit()
         Me.BrCodeControl = New DevExpress.XtraEditors.BarCodeControl()
         Me.picButtons.SuspendLayout()
         CType(Me.chkProvider.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -307,6 +308,7 @@ Partial Class frmBarCodeGoodList
         Me.MGrid.MainView = Me.GV
         Me.MGrid.Margin = New System.Windows.Forms.Padding(2)
         Me.MGrid.Name = "MGrid"
+        Me.MGrid.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemPictureEdit1})
         Me.MGrid.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.MGrid.Size = New System.Drawing.Size(1188, 561)
         Me.MGrid.TabIndex = 194
@@ -475,7 +477,8 @@ Partial Class frmBarCodeGoodList
         Me.TileViewColumn10.AppearanceCell.Options.UseTextOptions = True
         Me.TileViewColumn10.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
         Me.TileViewColumn10.Caption = "بارکد"
-        Me.TileViewColumn10.FieldName = "Barcode"
+        Me.TileViewColumn10.ColumnEdit = Me.RepositoryItemPictureEdit1
+        Me.TileViewColumn10.FieldName = "BarcodeImage"
         Me.TileViewColumn10.Name = "TileViewColumn10"
         Me.TileViewColumn10.OptionsColumn.AllowEdit = False
         Me.TileViewColumn10.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[True]
@@ -483,6 +486,7 @@ Partial Class frmBarCodeGoodList
         Me.TileViewColumn10.OptionsColumn.TabStop = False
         Me.TileViewColumn10.OptionsEditForm.Caption = "چکها"
         Me.TileViewColumn10.OptionsEditForm.Visible = DevExpress.Utils.DefaultBoolean.[False]
+        Me.TileViewColumn10.UnboundType = DevExpress.Data.UnboundColumnType.[Object]
         Me.TileViewColumn10.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "SalePrice", "{0:N0}")})
         Me.TileViewColumn10.Visible = True
         Me.TileViewColumn10.Width = 193
@@ -578,6 +582,7 @@ Partial Class frmBarCodeGoodList
     Friend WithEvents TileViewColumn9 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
     Friend WithEvents TileViewColumn10 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
     Friend WithEvents TileViewColumn11 As DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn
+    Friend WithEvents RepositoryItemPictureEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
     Friend WithEvents Label8 As Label
     Private WithEvents chkProvider As DevExpress.XtraEditors.CheckedComboBoxEdit
     Private WithEvents BrCodeControl As DevExpress.XtraEditors.BarCodeControl

@@ -42,11 +42,11 @@ Partial Friend Class frmBarCodeGoodList
 
     End Sub
 
-    Private Sub GV_CustomUnboundColumnData(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs)
+    Private Sub GV_CustomUnboundColumnData(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs) Handles GV.CustomUnboundColumnData
 
         Dim View As DevExpress.XtraGrid.Views.Grid.GridView = TryCast(sender, DevExpress.XtraGrid.Views.Grid.GridView)
 
-        If Object.Equals(e.Column.FieldName, "Barcode") AndAlso e.IsGetData Then
+        If Object.Equals(e.Column.FieldName, "BarcodeImage") AndAlso e.IsGetData Then
             e.Value = GetQRCodeImage(View, e.ListSourceRowIndex)
         End If
 

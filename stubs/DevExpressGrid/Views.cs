@@ -655,15 +655,16 @@ namespace DevExpress.XtraGrid.Views.Base
             {
                 if (t.IsCurrentCellInEditMode) t.CancelEdit();
                 var vis = VisibleColumnsInOrder();
-                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name + ":" + IsCheck(c)));
+                var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name + ":" + IsCheck(c) + ":" + IsPicture(c)));
                 if (sig != columnsSig)
                 {
                     columnsSig = sig; shownCols = vis;
                     t.Rows.Clear(); t.Columns.Clear();
                     foreach (var c in vis)
                     {
-                        DataGridViewColumn dc = IsCheck(c) ? new DataGridViewCheckBoxColumn() : (DataGridViewColumn)new DataGridViewTextBoxColumn();
-                        dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
+                        DataGridViewColumn dc = IsCheck(c) ? new DataGridViewCheckBoxColumn() : IsPicture(c) ? new DataGridViewImageColumn { ImageLayout = DataGridViewImageCellLayout.Zoom } : (DataGridViewColumn)new DataGridViewTextBoxColumn();
+                        if (dc is DataGridViewImageColumn) dc.DefaultCellStyle.NullValue = null;
+                        dc.HeaderText = c.GetCaption(); dc.Name = c.Name ?? c.FieldName; dc.ReadOnly = CellReadOnly(c) || dc is DataGridViewCheckBoxColumn || dc is DataGridViewImageColumn; dc.SortMode = DataGridViewColumnSortMode.Programmatic;
                         if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                         var ap = c.AppearanceCell;
                         if (!ap.BackColor.IsEmpty) dc.DefaultCellStyle.BackColor = ap.BackColor;
@@ -701,7 +702,7 @@ namespace DevExpress.XtraGrid.Views.Base
             for (int k = 0; k < shownCols.Count && k < r.Cells.Count; k++)
             {
                 var c = shownCols[k]; var v = ListValue(li, c);
-                r.Cells[k].Value = r.Cells[k] is DataGridViewCheckBoxCell ? Checked(c, v) : (object)DisplayText(li, c, v);
+                r.Cells[k].Value = r.Cells[k] is DataGridViewCheckBoxCell ? Checked(c, v) : r.Cells[k] is DataGridViewImageCell ? Picture(v) : (object)DisplayText(li, c, v);
                 r.Cells[k].ErrorText = h == focused ? GetColumnError(c) : "";
             }
             StyleRow(r, h);
@@ -807,6 +808,14 @@ namespace DevExpress.XtraGrid.Views.Base
             try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); }
         }
         internal virtual RepositoryItem EditorFor(int r, GridColumn c) => c.ColumnEdit;
+        // a picture editor, or an image or byte[] field with no editor of its own, shows the picture
+        bool IsPicture(GridColumn c) => c.ColumnEdit is RepositoryItemPictureEdit || c.ColumnEdit == null && (ColumnType(c) == typeof(byte[]) || typeof(Image).IsAssignableFrom(ColumnType(c)));
+        static Image Picture(object v)
+        {
+            if (v is Image i) return i;
+            if (v is byte[] b && b.Length > 0) try { return Image.FromStream(new MemoryStream(b)); } catch (ArgumentException) { }
+            return null;
+        }
         bool IsCheck(GridColumn c) => c.ColumnEdit is RepositoryItemCheckEdit || c.ColumnEdit == null && ColumnType(c) == typeof(bool);
         static bool Checked(GridColumn c, object v) => c.ColumnEdit is RepositoryItemCheckEdit ce ? ce.GetDisplayText(v) == "Checked" : v is true;
         internal void UiShownEditor() => ShownEditor?.Invoke(this, EventArgs.Empty);
