@@ -240,3 +240,64 @@ BEGIN
     EXEC (@sql)
 END
 GO
+-- Units of the warehouse receipts (@RDType 1) or deliveries (2) dated @FromDate..@ToDate to be taken in as assets (FrmImportRec; frmImportData):
+-- the goods of the categories the import screens list as asset names (classes 2, 3, 6), one row per unit on the next free plates, in the import grids' column order.
+-- A unit already taken in is left out: of a receipt, an asset of its good, warehouse and receipt number still in the warehouse (syqk names it);
+-- of a delivery, one of its good and warehouse with its delivery number and year (rdnouse/yearrdnouse, or tempdocno/docyear as FrmImportDlv keeps them).
+-- A receipt gives its supplier (sccj, sccjDesc), date (ccrq) and the use state naming the warehouse; a delivery its cost centre (sccj, which the screen moves
+-- to sybm), date (ccrq, moved to rzrq) and the use state in use. Cost is the line's unit price (0 until the line is priced: no purchase invoice yet).
+-- @SysCode is the asking system (the asset screens pass 20, the accounting): tempdocno/docyear give the voucher the warehouse issued for the receipt or delivery.
+CREATE FUNCTION dbo.As_fnImportFromInvRec (@SysCode int, @RDType int, @FromDate int, @ToDate int)
+RETURNS @T TABLE (
+    bh nvarchar(50), mc nvarchar(200), xh nvarchar(100), zclb nvarchar(100), gbbh nvarchar(30), xxpz nvarchar(200), sccj nvarchar(200), sccjDesc nvarchar(200),
+    ccrq nvarchar(10), zjfs nvarchar(100), sybm nvarchar(100), syqk nvarchar(100), cfdd nvarchar(100), bgry nvarchar(100), rzrq nvarchar(10), sl float, dw nvarchar(30),
+    dj float, zcyz float, ljzj float, zcjz float, jczl float, zjff nvarchar(100), nx int, djrq nvarchar(10), djr nvarchar(100),
+    tempdocno int, docyear int, rdno int, invname nvarchar(200), rdnouse int, yearrdnouse int
+)
+AS
+BEGIN
+    DECLARE @n int, @Max int, @bh bigint, @InInv nvarchar(100), @InUse nvarchar(100)
+    DECLARE @L TABLE (RD_UID int, Units int)
+    DECLARE @U TABLE (RD_UID int, UnitNo int)
+    SELECT @InInv = ISNULL((SELECT TOP 1 syqk FROM As_BaseSyqk WHERE syqk LIKE N'%انبار%' ORDER BY ID), N'انبار')
+    SELECT @InUse = (SELECT TOP 1 CaptionStatusUse FROM As_BaseDefaultNO ORDER BY ID)
+    INSERT INTO @L (RD_UID, Units)
+    SELECT d.RD_UID, CAST(d.Amount AS int) - (SELECT COUNT(*) FROM As_zcMain m WHERE m.gbbh = d.GoodCode AND m.invname = i.InvName AND
+        ((@RDType = 1 AND m.rdno = d.RDNo AND m.syqk LIKE N'%انبار%') OR
+         (@RDType = 2 AND ((m.rdnouse = d.RDNo AND m.yearrdnouse = CAST(d.FinancYear AS int)) OR (m.tempdocno = d.RDNo AND m.docyear = CAST(d.FinancYear AS int) AND m.syqk NOT LIKE N'%انبار%')))))
+    FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD JOIN Inventory i ON i.InvCode = h.InvCode
+    JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode
+    WHERE d.RDType = @RDType AND h.RDDate BETWEEN @FromDate AND @ToDate AND c.CatclassCode IN (2, 3, 6)
+    SELECT @Max = MAX(Units) FROM @L
+    SET @n = 1
+    WHILE @n <= ISNULL(@Max, 0)
+    BEGIN
+        INSERT INTO @U (RD_UID, UnitNo) SELECT RD_UID, @n FROM @L WHERE Units >= @n
+        SET @n = @n + 1
+    END
+    SELECT @bh = ISNULL(MAX(CAST(bh AS bigint)), (SELECT TOP 1 CAST(firstNO AS bigint) FROM As_BaseDefaultNO ORDER BY ID) - 1) FROM As_zcMain
+    INSERT INTO @T
+    SELECT CAST(@bh + u.k AS nvarchar(50)), g.GoodName, '', '', d.GoodCode, ISNULL(d.RowDesc, ''),
+        CASE WHEN @RDType = 1 THEN CAST(h.DetailCode AS nvarchar(20)) ELSE a.DetailAccDesc END, a.DetailAccDesc, dbo.NtoD(h.RDDate), '',
+        CASE WHEN @RDType = 1 THEN '' ELSE a.DetailAccDesc END, CASE WHEN @RDType = 1 THEN @InInv ELSE @InUse END, '',
+        CASE WHEN @RDType = 1 THEN '' ELSE ISNULL(h.RecDeliver, '') END, CASE WHEN @RDType = 1 THEN '' ELSE dbo.NtoD(h.RDDate) END, 1, g.CountUnit,
+        ISNULL(d.Fee, 0), ISNULL(d.Fee, 0), 0, ISNULL(d.Fee, 0), 0, '', 0, '', '',
+        h.AutoDocNo, CAST(h.FinancYear AS int), CASE WHEN @RDType = 1 THEN d.RDNo ELSE d.BaseNo END, i.InvName,
+        CASE WHEN @RDType = 1 THEN NULL ELSE d.RDNo END, CASE WHEN @RDType = 1 THEN NULL ELSE CAST(d.FinancYear AS int) END
+    FROM (SELECT x.RD_UID, ROW_NUMBER() OVER (ORDER BY xi.InvName, xd.FinancYear, xd.RDNo, xd.ItemRow, xd.RD_UID, x.UnitNo) AS k
+          FROM @U x JOIN GoodRecDlv xd ON xd.RD_UID = x.RD_UID JOIN Inventory xi ON xi.InvCode = xd.InvCode) u
+    JOIN GoodRecDlv d ON d.RD_UID = u.RD_UID JOIN GoodRecDlvH h ON h.idRD = d.idRD JOIN Inventory i ON i.InvCode = h.InvCode
+    JOIN Good g ON g.GoodCode = d.GoodCode LEFT JOIN A_DetailAccIdent a ON a.DetailAccCode = h.DetailCode
+    RETURN
+END
+GO
+-- The units of the deliveries (@RDType 2) to be taken in from the warehouse's consumption (FrmImportDlv), in its grid's column order:
+-- the cost centre (sybm) and date of use (rzrq) of the delivery; tempdocno/docyear its number and year, rdno the receipt it was delivered from.
+CREATE FUNCTION dbo.As_fnImportFromInvDlv (@SysCode int, @RDType int)
+RETURNS TABLE
+AS
+RETURN
+SELECT bh, mc, xh, zclb, gbbh, xxpz, '' AS sccj, '' AS ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx, djrq, djr,
+    rdnouse AS tempdocno, yearrdnouse AS docyear, rdno, invname
+FROM dbo.As_fnImportFromInvRec(@SysCode, @RDType, 0, 2147483647)
+GO

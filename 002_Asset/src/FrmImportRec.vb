@@ -482,9 +482,9 @@ LocalError:
             strSQLValue = ""
             StrInsertSQL = ""
 
-            ' Rows with zero value, whose usage text in the source grid at the same index contains
-            ' "انبار", are skipped without an insert.
-            If Val(FlxDst(i, Colzcyz)) = 0 And FlxScr(i, Colsyqk).ToString.Contains("انبار") Then
+            ' Rows with zero value (pink, no purchase invoice yet) whose usage text contains
+            ' "انبار" are skipped without an insert.
+            If Val(FlxDst(i, Colzcyz)) = 0 And FlxDst(i, Colsyqk).ToString.Contains("انبار") Then
                 Continue For
             End If
 

@@ -1,0 +1,75 @@
+Imports JMPUB
+Imports Xunit
+
+' 002_Asset ("اموال"), further jobs: assets taken in from the warehouse's receipts and deliveries (FrmImportRec, FrmImportDlv).
+Public Class AssetJobs4Tests
+    ' Goods of a category of the class the import screens list as asset names (013 frmCategory).
+    Public Sub New()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into GoodCategory (CatCode, CatName, CatclassCode) Select 9601, N'تجهيزات آزمون', 2 Where Not Exists (Select 1 From GoodCategory Where CatCode = 9601)" &
+                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Select N'96010001', N'رايانه روميزي', N'دستگاه', 9601 Where Not Exists (Select 1 From Good Where GoodCode = N'96010001')" &
+                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Select N'96010002', N'چاپگر ليزري', N'دستگاه', 9601 Where Not Exists (Select 1 From Good Where GoodCode = N'96010002')" &
+                                   " Delete From As_zcMain")
+               End Sub)
+    End Sub
+
+    ' Clicks the ribbon button of the screen's field Name.
+    Private Shared Sub Tlb(ByVal F As Form, ByVal Name As String)
+        CType(F.GetType.GetField("_" & Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), C1.Win.C1Ribbon.RibbonButton).PerformClick()
+    End Sub
+
+    Private Shared Function Rows(ByVal Sql As String) As String
+        Return BuyConfigJobsTests.Rows(Sql)
+    End Function
+
+    ' A voucher of warehouse 1 made on 013's receipt (delivery) screen with lines (good, quantity, unit price; price "" leaves it unpriced); returns its number.
+    Private Shared Function Voucher(ByVal Button As String, ByVal ParamArray Lines As String()) As String
+        Dim No = ""
+        MainTests.FromRibbon("حسابداري انبار", Button, Sub(F)
+            Dim G = CType(F, InvAcc.frmGoodInOut)
+            AssetJobsTests.Shown(Sub() G.cmdNew.PerformClick())
+            For I = 0 To Lines.Length - 1 Step 3
+                For Each C In {5, 13, 15}
+                    Dim V = Lines(I + {5, 13, 15}.ToList.IndexOf(C))
+                    If V = "" Then Continue For
+                    G.vsfGoodList.Select(I \ 3 + 1, C)
+                    If G.vsfGoodList.Editor Is Nothing Then G.vsfGoodList.StartEditing(I \ 3 + 1, C)
+                    G.vsfGoodList.EditText = V
+                    G.vsfGoodList.FinishEditing()
+                Next
+            Next
+            Assert.Empty(AssetJobsTests.Shown(Sub() G.cmdSave.PerformClick()))
+            No = G.mseRDNo.Text.Trim
+        End Sub)
+        Return No
+    End Function
+
+    ' A receipt of two computers priced and a printer not priced yet (no purchase invoice) is listed on the receipts' import screen, one row per unit
+    ' on the next plates; all three moved to the destination and taken in: the computers become assets in the warehouse, the printer (pink) is not saved.
+    ' Loaded again, only the printer is left; a delivery of one computer is then listed with its date of use.
+    <Fact>
+    Public Sub ReceiptUnitsAreTakenInAsAssetsOnNewPlates()
+        Dim RNo = Voucher("رسيد انبار", "96010001", "2", "", "96010002", "1", "")
+        Assert.Equal("96010001 2 | 96010002 1", Rows("Select GoodCode, Amount From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = " & RNo & " Order By ItemRow"))
+        ' the computers' line priced as their purchase invoice prices it
+        Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 15000000, Price = 30000000 Where RDType = 1 And FinancYear = N'1405' And RDNo = " & RNo & " And GoodCode = N'96010001'"))
+        AssetJobsTests.Screen("اموال", "دریافت از انبار", Sub(F)
+            Dim Src = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "FlxScr")
+            Dim Dst = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "FlxDst")
+            Dim Kind = CType(F.GetType.GetField("_RCmbInvType", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), C1.Win.C1Ribbon.RibbonComboBox)
+            Kind.SelectedIndex = 0
+            Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbInvImport")))
+            Dim Listed = Function() Enumerable.Range(0, Src.Rows).Select(Function(R) String.Join(" ", {1, 2, 5, 12, 16, 19, 29}.Select(Function(C) Src.get_TextMatrix(R, C)))).ToArray
+            Assert.Equal({"1 رايانه روميزي 96010001 انبار 1 15000000 " & RNo, "2 رايانه روميزي 96010001 انبار 1 15000000 " & RNo, "3 چاپگر ليزري 96010002 انبار 1 0 " & RNo}, Listed())
+            Src.Select(0, 1, Src.Rows - 1, Src.Cols - 1, True)
+            Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbValid")))
+            Assert.Equal({"1", "2", "3"}, Enumerable.Range(1, Dst.Rows.Count - 1).Select(Function(R) CStr(Dst(R, 1))).ToArray)
+            Assert.Equal(Color.Pink, Dst.Rows(3).Style.BackColor)
+            Assert.Equal({"کاربر محترم", "پلاک گذاری"}, AssetJobsTests.Shown(Sub() Tlb(F, "TlbImport")).Select(Function(T) String.Join(" ", T.Trim.Split(" "c).Take(2))).ToArray)
+            Assert.Equal({"3 چاپگر ليزري 96010002 انبار 1 0 " & RNo}, Listed())
+        End Sub)
+        Assert.Equal("1 رايانه روميزي 96010001 انبار 1 دستگاه 15000000 15000000 " & RNo & " انبار مركزي | 2 رايانه روميزي 96010001 انبار 1 دستگاه 15000000 15000000 " & RNo & " انبار مركزي",
+                     Rows("Select bh, mc, gbbh, syqk, sl, dw, dj, zcyz, rdno, invname From As_zcMain Order By bh"))
+    End Sub
+End Class
