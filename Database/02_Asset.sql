@@ -297,7 +297,8 @@ CREATE FUNCTION dbo.As_fnImportFromInvDlv (@SysCode int, @RDType int)
 RETURNS TABLE
 AS
 RETURN
-SELECT bh, mc, xh, zclb, gbbh, xxpz, '' AS sccj, '' AS ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, sl, dw, dj, zcyz, ljzj, zcjz, jczl, zjff, nx, djrq, djr,
+SELECT bh, mc, xh, zclb, gbbh, xxpz, '' AS sccj, '' AS ccrq, zjfs, sybm, syqk, cfdd, bgry, rzrq, CAST(sl AS float) AS sl, dw, CAST(dj AS float) AS dj, CAST(zcyz AS float) AS zcyz,
+    CAST(ljzj AS float) AS ljzj, CAST(zcjz AS float) AS zcjz, CAST(jczl AS float) AS jczl, zjff, CAST(nx AS int) AS nx, djrq, djr,
     rdnouse AS tempdocno, yearrdnouse AS docyear, rdno, invname
 FROM dbo.As_fnImportFromInvRec(@SysCode, @RDType, 0, 2147483647)
 GO

@@ -72,4 +72,28 @@ Public Class AssetJobs4Tests
         Assert.Equal("1 رايانه روميزي 96010001 انبار 1 دستگاه 15000000 15000000 " & RNo & " انبار مركزي | 2 رايانه روميزي 96010001 انبار 1 دستگاه 15000000 15000000 " & RNo & " انبار مركزي",
                      Rows("Select bh, mc, gbbh, syqk, sl, dw, dj, zcyz, rdno, invname From As_zcMain Order By bh"))
     End Sub
+
+    ' Deliveries of a computer (priced as the warehouse's pricing prices it) and a printer not priced yet are listed on the consumption import screen,
+    ' one row per unit with their number; moved and taken in, the computer becomes an asset in use from the delivery's date, the printer (pink) is not saved.
+    <Fact>
+    Public Sub DeliveredUnitsAreTakenInAsAssetsInUse()
+        Voucher("رسيد انبار", "96010001", "1", "", "96010002", "1", "")
+        Dim DNo = Voucher("حواله انبار", "96010001", "1", "", "96010002", "1", "")
+        Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 12000000, Price = 12000000 Where RDType = 2 And FinancYear = N'1405' And RDNo = " & DNo & " And GoodCode = N'96010001'"))
+        Dim Day = CStr(TestDb.Scalar("Select StrDate From GoodRecDlvH Where RDType = 2 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & DNo))
+        AssetJobsTests.Screen("اموال", "مصرف از انبار", Sub(F)
+            Dim Src = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "FlxScr")
+            Dim Dst = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "FlxDst")
+            Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbInvImport")))
+            Assert.Equal({"1 رايانه روميزي در حال استفاده " & Day & " 12000000 " & DNo, "2 چاپگر ليزري در حال استفاده " & Day & " 0 " & DNo},
+                         Enumerable.Range(0, Src.Rows).Select(Function(R) String.Join(" ", {1, 2, 11, 14, 18, 26}.Select(Function(C) Src.get_TextMatrix(R, C)))).ToArray)
+            Src.Select(0, 1, Src.Rows - 1, Src.Cols - 1, True)
+            Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbValid")))
+            Assert.Equal(3, Dst.Rows.Count)
+            Assert.Equal(Color.Pink, Dst.Rows(2).Style.BackColor)
+            Assert.Equal({"کاربر محترم", "کلیه اطلاعات"}, AssetJobsTests.Shown(Sub() Tlb(F, "TlbImport")).Select(Function(T) String.Join(" ", T.Trim.Split(" "c).Take(2))).ToArray)
+        End Sub)
+        Assert.Equal("1 رايانه روميزي 96010001 در حال استفاده " & DateConvert.DtoN(Day) & " 12000000 " & DNo & " 1405 انبار مركزي",
+                     Rows("Select bh, mc, gbbh, syqk, rzrq, zcyz, tempdocno, docyear, invname From As_zcMain Order By bh"))
+    End Sub
 End Class

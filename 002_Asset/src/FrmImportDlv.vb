@@ -364,6 +364,8 @@ tmpSelectErr:
 
         Dim mCounter As Integer
         For mCounter = 1 To FlxDst.Rows.Count - 1
+            ' Pink rows (no cost yet) are shown only and not saved, as the prompt above tells.
+            If Val(FlxDst(mCounter, Colzcyz)) <= 0 Then Continue For
             ' Substring match: any stored barcode that contains this one sends the row to the
             ' UPDATE branch, whose WHERE clause then uses exact equality on @p30.
             sql = "select * from As_zcMain where bh Like '%' + @p0 + '%'"
