@@ -47,7 +47,7 @@ Public Class AssetJobs4Tests
 
     ' A receipt of two computers priced and a printer not priced yet (no purchase invoice) is listed on the receipts' import screen, one row per unit
     ' on the next plates; all three moved to the destination and taken in: the computers become assets in the warehouse, the printer (pink) is not saved.
-    ' Loaded again, only the printer is left; a delivery of one computer is then listed with its date of use.
+    ' Loaded again, only the printer is left.
     <Fact>
     Public Sub ReceiptUnitsAreTakenInAsAssetsOnNewPlates()
         Dim RNo = Voucher("رسيد انبار", "96010001", "2", "", "96010002", "1", "")
