@@ -40,9 +40,9 @@ Public Class ZenriRiaJobs3Tests
         Ui.Run(Sub()
                    Dim N = DateConvert.DtoN(Pub1.curDate)
                    SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
-                                   " Values (N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
-                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 1, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 1 And ReceiveNo = 9401" &
-                                   " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 1, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 1 And ReceiveNo = 9401")
+                                   " Values (N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
+                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 2, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 2 And ReceiveNo = 9401" &
+                                   " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 2 And ReceiveNo = 9401")
                End Sub)
         Return No
     End Function
@@ -50,7 +50,7 @@ Public Class ZenriRiaJobs3Tests
     ' ZenriRiaJobsTests' parties, without the cheque InvoicedAndPartPaid receives (which would fall on the next invoice of the same number).
     Private Shared Sub NoReceipt()
         J.Parties()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 1 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 1 Delete From RecPay Where ReceiveNo = 9401 And DevID = 1"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 2 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 2 Delete From RecPay Where ReceiveNo = 9401 And DevID = 2"))
     End Sub
 
     ' A grid's rows as the named cells' values (amounts to two places) joined by spaces.
@@ -116,7 +116,7 @@ Public Class ZenriRiaJobs3Tests
             Sub(R)
                 Dim D = CType(Members.Field(R, "gridChequeDev"), Janus.Windows.GridEX.GridEX)
                 D.Row = 0
-                D.GetRow(Enumerable.Range(0, D.RowCount).Single(Function(I) CInt(D.GetRow(I).Cells("DevId").Value) = 1)).Cells(0).Value = True
+                D.GetRow(Enumerable.Range(0, D.RowCount).Single(Function(I) CInt(D.GetRow(I).Cells("DevId").Value) = 2)).Cells(0).Value = True
                 CType(Members.Field(R, "rdbLastStatus"), RadioButton).Checked = True
                 Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
                 Assert.Equal({"940101 مشتري پخش 3000 در جريان وصول"}, Lines(CType(Members.Field(R, "gridCheque"), Janus.Windows.GridEX.GridEX), "CheqNo", "CustName", "Price", "LastStatusName"))
