@@ -371,6 +371,34 @@ BEGIN
     UPDATE GoodRecDlvH SET idEstDoc = NULL, AutoDocNo = NULL WHERE idEstDoc = @idAutoDoc
 END
 GO
+-- Receipts/deliveries evaluated (lines priced with their material, wage and overhead shares), priced in full and still without their
+-- voucher (frmDocControl modes 1 and 3). EstType 0: a standard evaluation (priced at the good's standard rate in force, frmUpdateStandardFee),
+-- 4: a process-technology evaluation (a product's lines priced by product costing, frmproductpricing).
+CREATE VIEW Ina_vuAdjustEvaluateControl
+AS
+SELECT h.idRD, h.FinancYear, h.RDType, h.InvCode, i.InvName, h.RDNo, h.TypeNo, t.RecDlvTypeDsc, h.RDDate, h.StrDate, t.momOpCode, b.DocDesc,
+    e.EstType, CASE WHEN e.EstType = 0 THEN N'ارزيابي استاندارد' ELSE N'قيمت گذاري محصول' END AS EstDesc, e.CatCode
+FROM (SELECT d.idRD, MIN(CASE WHEN s.GoodCode IS NULL THEN 4 ELSE 0 END) AS EstType, MIN(g.CatCode) AS CatCode
+      FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode
+      LEFT JOIN INA_StandardFee s ON s.FinancYear = d.FinancYear AND s.GoodCode = d.GoodCode AND s.StdMatShare IS NOT NULL
+      WHERE d.MatPrice IS NOT NULL GROUP BY d.idRD) e
+JOIN GoodRecDlvH h ON h.idRD = e.idRD
+JOIN Inventory i ON i.InvCode = h.InvCode
+JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+LEFT JOIN BaseDoc b ON b.OpCode = t.momOpCode
+WHERE h.idEstDoc IS NULL AND NOT EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD AND d.Price IS NULL)
+GO
+-- Deletes the evaluations of the receipts/deliveries in #idrds (frmDocControl mode 1): their evaluated lines are unpriced again (to be
+-- priced anew); one whose voucher is issued keeps its prices and is noted in its row; the others leave #idrds.
+CREATE PROCEDURE INA_spDeletePricing
+AS
+BEGIN
+    UPDATE #idrds SET note = N'سند آن صادر شده است' WHERE idrd IN (SELECT idRD FROM GoodRecDlvH WHERE idEstDoc IS NOT NULL)
+    UPDATE GoodRecDlv SET Fee = NULL, Price = NULL, MatPrice = NULL, WagePrice = NULL, OverPrice = NULL
+    WHERE MatPrice IS NOT NULL AND idRD IN (SELECT idrd FROM #idrds WHERE note IS NULL)
+    DELETE FROM #idrds WHERE note IS NULL
+END
+GO
 -- 013 period end
 -- Closings of warehouse operations: each up to a day number (frmInvClosing); a later closing may not go back before the last one.
 CREATE TABLE C_QueueCreateDate (

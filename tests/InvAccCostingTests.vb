@@ -30,7 +30,7 @@ Public Class InvAccCostingTests
     End Sub
 
     ' Clicks a button of the inventory-accounting tab and hands the screen it opened (inside or outside the MDI window) to Check.
-    Private Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
+    Friend Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
@@ -56,7 +56,7 @@ Public Class InvAccCostingTests
     End Sub
 
     ' Clicks a button of frmDocControl and waits for its background work to end; returns the messages shown.
-    Private Shared Function Worked(ByVal F As frmDocControl, ByVal Btn As Button) As List(Of String)
+    Friend Shared Function Worked(ByVal F As frmDocControl, ByVal Btn As Button) As List(Of String)
         Return Dialogs.Answering(Sub()
                                      Btn.PerformClick()
                                      Do While F.BackgroundWorker1.IsBusy
@@ -67,13 +67,13 @@ Public Class InvAccCostingTests
     End Function
 
     ' Ticks the listed receipts/deliveries of these numbers only, as the user does in the check column.
-    Private Shared Sub Ticked(ByVal F As frmDocControl, ByVal ParamArray RDNos As Integer())
+    Friend Shared Sub Ticked(ByVal F As frmDocControl, ByVal ParamArray RDNos As Integer())
         For R As Integer = 1 To F.flxDocControl.Rows - 1
             F.flxDocControl(R, 4) = RDNos.Contains(CInt(Val(F.flxDocControl.TextMatrix(R, 5))))
         Next
     End Sub
 
-    Private Shared Function Listed(ByVal F As frmDocControl, ByVal RDNo As Integer) As Integer
+    Friend Shared Function Listed(ByVal F As frmDocControl, ByVal RDNo As Integer) As Integer
         For R As Integer = 1 To F.flxDocControl.Rows - 1
             If F.flxDocControl.TextMatrix(R, 5) = CStr(RDNo) Then Return R
         Next

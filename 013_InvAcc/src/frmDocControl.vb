@@ -151,8 +151,6 @@ Friend Class frmDocControl
 
                 BackgroundWorker1.RunWorkerAsync()
 
-                LoadData()
-
                 BackgroundWorker1.ReportProgress(100)
                 '--------------------------------------------------------------------------
                 '-End     CMDDOCDEL_Click()
@@ -620,6 +618,7 @@ ErrHandler:
                 Me.Text = "حذف ارزيابي هاي استاندارد"
 
                 ToolTip1.SetToolTip(CmdDocDel, "حذف ارزيابي هاي استاندارد")
+                CmdDocDel.Visible = True
 
                 optDocDateArz.Visible = False
                 optDocDateRD.Visible = False
