@@ -799,3 +799,68 @@ BEGIN
     END
 END
 GO
+-- 013 errors before pricing (frmCalcRemErrs)
+-- The first delivery of each good of a category (all: '%', else a list "code1, code2") and warehouse, up to a date, that leaves its stock
+-- negative (pricing cannot price it), with the later receipts of the good proposed to be dated back to it until they cover the shortfall:
+-- @Mode 1 the largest receipts first (fewest changes), 2 the nearest dates first. TypeID 2: the delivery, 1: a receipt with its new date
+-- (RDDatePos); Related names the delivery both belong to (frmCalcRemErrs).
+CREATE PROCEDURE Ina_SpCalcBeforErrorList @FinancYear nvarchar(4), @ToDate int, @CatCode int, @Mode smallint, @GoodList nvarchar(4000)
+AS
+BEGIN
+    CREATE TABLE #Mov (RD_UID int, RDType smallint, InvCode smallint, GoodCode nvarchar(30), RDDate int, Amount float, Stock float)
+    INSERT INTO #Mov (RD_UID, RDType, InvCode, GoodCode, RDDate, Amount, Stock)
+    SELECT v.RD_UID, v.RDType, v.InvCode, v.GoodCode, v.RDDate, v.Amount,
+        (SELECT SUM(CASE WHEN m.RDType = 1 THEN m.Amount ELSE -m.Amount END) FROM GoodRecDlvV m WHERE m.FinancYear = v.FinancYear AND m.InvCode = v.InvCode
+            AND m.GoodCode = v.GoodCode AND (m.RDDate < v.RDDate OR (m.RDDate = v.RDDate AND (m.RDType < v.RDType OR (m.RDType = v.RDType AND m.RD_UID <= v.RD_UID)))))
+    FROM GoodRecDlvV v JOIN Good g ON g.GoodCode = v.GoodCode
+    WHERE v.FinancYear = @FinancYear AND g.CatCode = @CatCode
+        AND (v.GoodCode LIKE @GoodList OR ',' + REPLACE(@GoodList, ' ', '') + ',' LIKE '%,' + v.GoodCode + ',%')
+    CREATE TABLE #Err (RD_UID int, InvCode smallint, GoodCode nvarchar(30), RDDate int, Short float)
+    INSERT INTO #Err (RD_UID, InvCode, GoodCode, RDDate, Short)
+    SELECT e.RD_UID, e.InvCode, e.GoodCode, e.RDDate, -e.Stock FROM #Mov e WHERE e.RDType = 2 AND e.Stock < 0 AND e.RDDate <= @ToDate
+        AND NOT EXISTS (SELECT 1 FROM #Mov f WHERE f.InvCode = e.InvCode AND f.GoodCode = e.GoodCode AND f.RDType = 2 AND f.Stock < 0
+            AND (f.RDDate < e.RDDate OR (f.RDDate = e.RDDate AND f.RD_UID < e.RD_UID)))
+    CREATE TABLE #Rec (Err int, RD_UID int, RDDate int)
+    INSERT INTO #Rec (Err, RD_UID, RDDate)
+    SELECT e.RD_UID, r.RD_UID, e.RDDate FROM #Err e JOIN #Mov r ON r.InvCode = e.InvCode AND r.GoodCode = e.GoodCode AND r.RDType = 1 AND r.RDDate > e.RDDate
+    WHERE ISNULL((SELECT SUM(p.Amount) FROM #Mov p WHERE p.InvCode = e.InvCode AND p.GoodCode = e.GoodCode AND p.RDType = 1 AND p.RDDate > e.RDDate
+        AND CASE WHEN @Mode = 1 THEN CASE WHEN p.Amount > r.Amount OR (p.Amount = r.Amount AND p.RD_UID < r.RD_UID) THEN 1 ELSE 0 END
+                 ELSE CASE WHEN p.RDDate < r.RDDate OR (p.RDDate = r.RDDate AND p.RD_UID < r.RD_UID) THEN 1 ELSE 0 END END = 1), 0) < e.Short
+    SELECT CAST(0 AS bit) AS Sel, v.GoodCode, v.GoodName, v.InvCode, y.Related, x.ErrDesc, v.Amount, v.StrDate AS RDDate, dbo.NtoD(x.NewDate) AS RDDatePos,
+        v.RDNo, v.TypeNo, CASE v.PricingType WHEN 0 THEN N'بدون قيمت گذاري' WHEN 1 THEN N'به مبلغ سند' ELSE N'ميانگين' END AS PricingTypeDesc,
+        v.Fee, CAST(NULL AS float) AS FeeMod, v.idRD AS IdRD, x.TypeID
+    FROM (SELECT e.RD_UID AS Err, e.RD_UID, 2 AS TypeID, e.RDDate AS NewDate, N'كاردكس منفي: كسري ' + CAST(e.Short AS nvarchar(20)) AS ErrDesc FROM #Err e
+          UNION ALL
+          SELECT r.Err, r.RD_UID, 1, r.RDDate, N'انتقال رسيد به تاريخ تحويل' FROM #Rec r) x
+    JOIN (SELECT e.RD_UID AS Err, d.GoodCode + N' - ' + d.RecDlvTypeDsc + N' ' + CAST(d.RDNo AS nvarchar(10)) + N' - ' + d.StrDate AS Related
+          FROM #Err e JOIN GoodRecDlvV d ON d.RD_UID = e.RD_UID) y ON y.Err = x.Err
+    JOIN GoodRecDlvV v ON v.RD_UID = x.RD_UID
+    ORDER BY v.GoodCode, v.InvCode, y.Related, x.TypeID DESC, v.RDDate
+END
+GO
+-- Issues again the warehouse voucher of a receipt/delivery whose voucher is issued (its date or lines changed): the old one is deleted and
+-- a new one made on its own date by the same user (frmCalcRemErrs, frmBatchUpdate); one without voucher is left alone.
+CREATE PROCEDURE INA_RenewInvDocuments @idRD int
+AS
+BEGIN
+    DECLARE @idAutoDoc int, @FinancYear nvarchar(4), @SysCode smallint, @UserCode int, @R int
+    SELECT @idAutoDoc = h.idEstDoc, @FinancYear = h.FinancYear FROM GoodRecDlvH h WHERE h.idRD = @idRD
+    IF @idAutoDoc IS NULL RETURN 0
+    SELECT @SysCode = SysCode, @UserCode = UserCode FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+    EXEC INA_spDeleteDocWithIdRD @idAutoDoc
+    SET @R = 0
+    EXEC @R = INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @idRD
+    RETURN @R
+END
+GO
+-- A receipt/delivery may not be dated back before a stocktaking of its warehouse in the year (I_InvVerify.ToDate after its new date), as
+-- I_AllowChangeGLVH tells the voucher screen; frmCalcRemErrs disables it while it dates receipts back.
+CREATE TRIGGER Trg_CheckInvVerify ON GoodRecDlvH AFTER UPDATE
+AS
+IF EXISTS (SELECT 1 FROM inserted i JOIN deleted d ON d.idRD = i.idRD JOIN I_InvVerify v ON v.InvCode = i.InvCode AND v.FinancYear = i.FinancYear
+    WHERE i.RDDate <> d.RDDate AND v.ToDate > i.RDDate)
+BEGIN
+    RAISERROR (N'تاريخ رسيد/تحويل قبل از انبارگرداني انبار است', 16, 1)
+    ROLLBACK TRANSACTION
+END
+GO

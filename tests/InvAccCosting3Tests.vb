@@ -56,4 +56,56 @@ Public Class InvAccCosting3Tests
             InvAccCostingTests.Unissued(97311)
         End Try
     End Sub
+
+    ' A delivery of 7 against a stock of 5 (shortfall 2) is listed with the receipt proposed to be dated back to it: by amount the later
+    ' receipt of 5, by date the nearer one of 3; saved (past a stocktaking of the warehouse), the receipt takes the delivery's date, its
+    ' voucher is issued again on it, and the error is gone.
+    <Fact>
+    Public Sub NegativeStockIsMendedByDatingAReceiptBack()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9733, 97321)
+                   SQLLib.ExecuteX("Update GoodRecDlv Set GoodCode = N'9733-2', Amount = 7 Where RDType = 2 And RDNo = 97322" &
+                                   " Update GoodRecDlv Set Fee = 40, Price = 120 Where RDNo = 97323" &
+                                   " Delete From GoodRecDlv Where RDNo = 97324 Delete From GoodRecDlvH Where RDNo = 97324" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 97324, 101, " & DateConvert.DtoN("1405/09/15") & ", N'1405/09/15')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, 1, N'1405', 1, 97324, N'9733-2', 5, 40, 200 From GoodRecDlvH Where RDType = 1 And RDNo = 97324" &
+                                   " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, " & CInt(TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 97323")) &
+                                   " Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, ToDate, strToDate) Values (N'1405', 9, 1, 97321, N'9733-1', " & DateConvert.DtoN("1405/09/30") & ", N'1405/09/30')")
+               End Sub)
+        Dim Rows = Function(F As frmCalcRemErrs) String.Join(" ", Enumerable.Range(1, F.fgList.Rows - 1).Where(Function(R) F.fgList.TextMatrix(R, 16) <> "").
+                                                        Select(Function(R) F.fgList.TextMatrix(R, 10) & ":" & F.fgList.TextMatrix(R, 16) & ":" & F.fgList.TextMatrix(R, 9)))
+        Try
+            PricingTests.FromRibbon(Of frmCalculatePricing)("قيمت گذاري رسيد و حواله",
+                   Sub(P)
+                       Dim Texts As New List(Of String)
+                       Texts.AddRange(Dialogs.Answering(Of frmCalcRemErrs)(Sub() P.cmdRemErr.PerformClick(),
+                                 Sub(F)
+                                     Try
+                                         F.cmbCatCode.SelectedValue = 9733
+                                         CObj(F.Controls.Find("ChkComboGood", True)(0)).CheckAll()
+                                         F.mseToDate.Text = "1405/09/30"
+                                         F.RadSelDocType.SelectedIndex = 0
+                                         F.Command1(2).PerformClick()
+                                         Assert.Equal("97322:2:1405/09/11 97324:1:1405/09/11", Rows(F))
+                                         F.RadSelDocType.SelectedIndex = 1
+                                         F.Command1(2).PerformClick()
+                                         Assert.Equal("97322:2:1405/09/11 97323:1:1405/09/11", Rows(F))
+                                         F.chkForm(0).CheckState = CheckState.Checked
+                                         Texts.AddRange(InvAccCostingTests.SayingYes(Sub() F.Command1(1).PerformClick()))
+                                         Assert.Equal("", Rows(F))
+                                     Finally
+                                         F.Close()
+                                     End Try
+                                 End Sub))
+                       Assert.Contains(".اطلاعات ثبت گرديد", Texts)
+                   End Sub)
+            Assert.Equal("1405/09/11 1405/09/11", String.Join(" ", SQLLib.SelectX("Select H.StrDate, D.strDocDate From GoodRecDlvH H Join A_AccDocuments D On D.FinancYear = H.FinancYear And D.TempDocNo = H.AutoDocNo Where H.RDType = 1 And H.RDNo = 97323").Rows(0).ItemArray))
+            Assert.Equal("11101:120/0 11301:0/120", InvAccCostingTests.Voucher(97323))
+            Assert.Equal("1405/09/15", CStr(TestDb.Scalar("Select StrDate From GoodRecDlvH Where RDNo = 97324")))
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_InvVerify Where TagNo = 97321"))
+            InvAccCostingTests.Unissued(97321)
+        End Try
+    End Sub
+
 End Class

@@ -21,7 +21,7 @@ Public Class PricingTests
     End Sub
 
     ' Clicks a ribbon button of the inventory-accounting tab and hands the dialog of type T it shows to Check, then closes it.
-    Private Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
+    Friend Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
