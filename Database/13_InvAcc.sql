@@ -864,3 +864,62 @@ BEGIN
     ROLLBACK TRANSACTION
 END
 GO
+-- 013 purchase cost evaluation (frmEvaluateGoodRdPricd)
+-- Invoice types (17_Managment.sql keeps a guarded copy that is then skipped). PricingMask: what of a purchase invoice line's price its receipt
+-- line takes when the purchase cost is evaluated: 1 the line's price, 2 its share of the invoice's additions, 4 less its share of the reductions (0: none).
+IF OBJECT_ID('FactType') IS NULL
+CREATE TABLE FactType (
+    TypeNo smallint NOT NULL PRIMARY KEY,
+    TypeDsc nvarchar(50) NOT NULL,
+    CopyTo nvarchar(50) NULL,
+    OK1 nvarchar(50) NULL,
+    OK2 nvarchar(50) NULL,
+    OK3 nvarchar(50) NULL,
+    OK4 nvarchar(50) NULL,
+    OK5 nvarchar(50) NULL,
+    PricingMask smallint NOT NULL DEFAULT 0
+)
+GO
+-- Lines of purchase invoices (types with a PricingMask) that carry a receipt line (FactItem1.RD_UID), with the line's finished price by its
+-- type's mask (shares in proportion to the line's price) and the receipt line's current price; FactNo is filled once the receipt line
+-- carries the finished price (frmEvaluateGoodRdPricd).
+CREATE VIEW ina_vuEvaluatePrice
+AS
+SELECT '0' AS Selected, f.idFact AS IdFact, N'فاكتور ' + CAST(f.FactNo AS nvarchar(10)) AS FactNoDesc, t.TypeDsc, f.StrDate AS FactDateDesc,
+    a.DetailAccDesc, i.InvName AS Inv, r.RecDlvTypeDsc + N' ' + CAST(r.RDNo AS nvarchar(10)) AS RDType, r.GoodCode, r.GoodName, p.FinishedPrice,
+    r.Price AS CurrentPrice, CASE WHEN ROUND(r.Price, 0) = p.FinishedPrice THEN f.FactNo END AS FactNo, f.FactDate, f.FinancYear, f.TypeNo, r.RD_UID
+FROM (SELECT x.TypeNo, x.FinancYear, x.FactNo, x.RD_UID, ROUND(CASE WHEN t.PricingMask & 1 = 1 THEN ISNULL(x.Price, 0) ELSE 0 END
+        + CASE WHEN t.PricingMask & 2 = 2 AND s.Total <> 0 THEN ISNULL(f.AddTotal, 0) * ISNULL(x.Price, 0) / s.Total ELSE 0 END
+        - CASE WHEN t.PricingMask & 4 = 4 AND s.Total <> 0 THEN ISNULL(f.RedTotal, 0) * ISNULL(x.Price, 0) / s.Total ELSE 0 END, 0) AS FinishedPrice
+      FROM FactItem1 x JOIN Fact f ON f.TypeNo = x.TypeNo AND f.FinancYear = x.FinancYear AND f.FactNo = x.FactNo JOIN FactType t ON t.TypeNo = x.TypeNo
+      JOIN (SELECT TypeNo, FinancYear, FactNo, SUM(ISNULL(Price, 0)) AS Total FROM FactItem1 GROUP BY TypeNo, FinancYear, FactNo) s
+        ON s.TypeNo = x.TypeNo AND s.FinancYear = x.FinancYear AND s.FactNo = x.FactNo
+      WHERE t.PricingMask > 0 AND x.RD_UID IS NOT NULL) p
+JOIN Fact f ON f.TypeNo = p.TypeNo AND f.FinancYear = p.FinancYear AND f.FactNo = p.FactNo
+JOIN FactType t ON t.TypeNo = f.TypeNo
+JOIN GoodRecDlvV r ON r.RD_UID = p.RD_UID
+JOIN Inventory i ON i.InvCode = r.InvCode
+LEFT JOIN A_DetailAccIdent a ON a.DetailAccCode = f.DetailCode1
+GO
+-- Prices the receipt lines of the invoices in #Fact (IdFact) at the invoice's finished price (ina_vuEvaluatePrice) and issues again the
+-- voucher of a receipt already issued (INA_RenewInvDocuments) (frmEvaluateGoodRdPricd).
+CREATE PROCEDURE Fact_GoodRecDlvUpdateBatch @SysCode smallint, @UserCode int
+AS
+BEGIN
+    DECLARE @idRD int, @R int
+    UPDATE GoodRecDlv SET
+        Price = (SELECT MAX(e.FinishedPrice) FROM ina_vuEvaluatePrice e WHERE e.RD_UID = GoodRecDlv.RD_UID AND e.IdFact IN (SELECT IdFact FROM #Fact)),
+        Fee = (SELECT MAX(e.FinishedPrice) FROM ina_vuEvaluatePrice e WHERE e.RD_UID = GoodRecDlv.RD_UID AND e.IdFact IN (SELECT IdFact FROM #Fact)) / NULLIF(Amount, 0)
+    WHERE RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
+    SELECT @idRD = MIN(d.idRD) FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+    WHERE h.idEstDoc IS NOT NULL AND d.RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        EXEC @R = INA_RenewInvDocuments @idRD
+        IF @R <> 0 RETURN @R
+        SELECT @idRD = MIN(d.idRD) FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+        WHERE h.idEstDoc IS NOT NULL AND d.idRD > @idRD AND d.RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
+    END
+    RETURN 0
+END
+GO

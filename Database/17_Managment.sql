@@ -97,6 +97,8 @@ CREATE TABLE BaseType (
     [ItemDesc5] nvarchar(20) NULL
 )
 GO
+-- Invoice types: defined in 13_InvAcc.sql, which reads them first; this guarded copy is then skipped.
+IF OBJECT_ID('FactType') IS NULL
 CREATE TABLE FactType (
     TypeNo smallint NOT NULL PRIMARY KEY,
     TypeDsc nvarchar(50) NOT NULL,
@@ -105,7 +107,8 @@ CREATE TABLE FactType (
     OK2 nvarchar(50) NULL,
     OK3 nvarchar(50) NULL,
     OK4 nvarchar(50) NULL,
-    OK5 nvarchar(50) NULL
+    OK5 nvarchar(50) NULL,
+    PricingMask smallint NOT NULL DEFAULT 0
 )
 GO
 CREATE TABLE Method (

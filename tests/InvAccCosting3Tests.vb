@@ -108,4 +108,38 @@ Public Class InvAccCosting3Tests
         End Try
     End Sub
 
+    ' A purchase invoice (its type takes the line's price and its share of the additions) of the receipt's two lines, 1100 and 200 with 130
+    ' added, is listed with their finished prices 1210 and 220; evaluated, the receipt lines take them and the receipt's voucher is issued again.
+    <Fact>
+    Public Sub PurchaseCostIsEvaluatedFromTheInvoice()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9734, 97331)
+                   Dim Uid = Function(G As String) CInt(TestDb.Scalar("Select RD_UID From GoodRecDlv Where RDType = 1 And RDNo = 97331 And GoodCode = N'" & G & "'"))
+                   SQLLib.ExecuteX("Delete From FactItem1 Where TypeNo = 9734 Delete From Fact Where TypeNo = 9734 Delete From FactType Where TypeNo = 9734" &
+                                   " Insert Into FactType (TypeNo, TypeDsc, PricingMask) Values (9734, N'فاكتور خريد', 3)" &
+                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, InvCode, FactPrice, AddTotal, RedTotal) Values (9734, N'1405', 97331, " & DateConvert.DtoN("1405/09/10") & ", N'1405/09/10', 1, 1430, 130, 50)" &
+                                   " Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, Fee, Price, TotPrice, RD_UID) Values (9734, N'1405', 97331, 1, N'9734-1', 10, 110, 1100, 1100, " & Uid("9734-1") & ")" &
+                                   " Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, Fee, Price, TotPrice, RD_UID) Values (9734, N'1405', 97331, 2, N'9734-2', 5, 40, 200, 200, " & Uid("9734-2") & ")" &
+                                   " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, " & CInt(TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 97331")))
+               End Sub)
+        Dim Rows = Function(F As frmEvaluateGoodRdPricd) String.Join(" ", Enumerable.Range(1, F.flxEvaluate.Rows - 1).Where(Function(R) F.flxEvaluate.TextMatrix(R, 8) Like "9734-*").
+                                                        Select(Function(R) F.flxEvaluate.TextMatrix(R, 8) & ":" & F.flxEvaluate.TextMatrix(R, 10) & ":" & F.flxEvaluate.TextMatrix(R, 12)))
+        Try
+            InvAccCostingTests.FromRibbon(Of frmEvaluateGoodRdPricd)("ارزيابي قيمت تمام شده خريد",
+                       Sub(F)
+                           F.mskFormDate.Text = "1405/12/29"
+                           F.chkFactType.CheckState = CheckState.Checked
+                           F.dcmFactType.SelectedValue = CShort(9734)
+                           F.cmdAction(2).PerformClick()
+                           Assert.Equal("9734-1:1210: 9734-2:220:", Rows(F))
+                           F.chkAllSelect.CheckState = CheckState.Checked
+                           Assert.Empty(InvAccCostingTests.SayingYes(Sub() F.cmdAction(1).PerformClick()))
+                           Assert.Equal("9734-1:1210:97331 9734-2:220:97331", Rows(F))
+                       End Sub)
+            Assert.Equal("1210/121 220/44", String.Join(" ", SQLLib.SelectX("Select Price, Fee From GoodRecDlv Where RDType = 1 And RDNo = 97331 Order By GoodCode").Rows.Cast(Of DataRow).Select(Function(R) R(0) & "/" & R(1))))
+            Assert.Equal("11101:1430/0 11301:0/1430", InvAccCostingTests.Voucher(97331))
+        Finally
+            InvAccCostingTests.Unissued(97331)
+        End Try
+    End Sub
 End Class

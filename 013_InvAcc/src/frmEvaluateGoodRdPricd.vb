@@ -88,7 +88,7 @@ Friend Class frmEvaluateGoodRdPricd
                         RetVal = ExecuteX(strSql, False, 200, False, True, ErrLevel, Trans)
                         If RetVal = -1 Then GoTo DbErrorHandler
                         For No = 1 To .Rows - 1
-                            If .TextMatrix(No, clSelected) = "-1" And Trim(.TextMatrix(No, clFactNo)) = "" Then
+                            If .TextMatrix(No, clSelected) = "-1" And Trim(.TextMatrix(No, clFactNo)) = "" And Trim(.TextMatrix(No, clIdFact)) <> "" Then
                                 strSql = "Insert Into #Fact ( IdFact )  values(" & Trim(.TextMatrix(No, clIdFact)) & " )"
                                 RetVal = ExecuteX(strSql, False, 200, False, True, ErrLevel, Trans)
                                 If RetVal < 0 Then GoTo DbErrorHandler
