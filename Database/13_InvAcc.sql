@@ -588,12 +588,17 @@ BEGIN
     RETURN 0
 END
 GO
--- Lines of receipts/deliveries whose warehouse voucher is issued, with the voucher (idAutoDoc, DocNo = TempDocNo); the pricing run
--- (CalculateNumber, GP_UID) is not kept per line here (frmDocDeleteDev, frmDocDelete, frmCalcDelete).
+-- Lines of receipts/deliveries whose warehouse voucher is issued, with the voucher (idAutoDoc, DocNo = TempDocNo) and, for a delivery priced
+-- at the average, the pricing run of its category that priced it (CalculateNumber: the first run of the year dated on or after it); GP_UID
+-- is not kept here (frmDocDeleteDev, frmDocDelete, frmCalcDelete).
 CREATE VIEW INA_vwGoodRDPriceDocDelFilter
 AS
 SELECT v.FinancYear, v.idRD AS IdRD, v.RD_UID, v.RDType, v.InvCode, i.InvName, v.RDNo, v.TypeNo, v.RecDlvTypeDsc, v.RDDate, v.StrDate, v.ItemRow,
-    v.GoodCode, v.GoodName, v.CountUnit, v.Amount, v.Fee, v.Price, g.CatCode, CAST(NULL AS int) AS CalculateNumber, CAST(NULL AS int) AS GP_UID,
+    v.GoodCode, v.GoodName, v.CountUnit, v.Amount, v.Fee, v.Price, g.CatCode,
+    CASE WHEN v.RDType = 2 AND v.PricingType = 2 THEN (SELECT c.CalculateNumber FROM INA_CalculateHistory c WHERE c.CatCode = g.CatCode
+        AND CAST(c.FinancYear AS nvarchar(4)) = v.FinancYear AND c.CalculateDate >= v.RDDate AND NOT EXISTS (SELECT 1 FROM INA_CalculateHistory e WHERE e.CatCode = c.CatCode
+        AND e.FinancYear = c.FinancYear AND e.CalculateDate >= v.RDDate AND (e.CalculateDate < c.CalculateDate OR (e.CalculateDate = c.CalculateDate AND e.IdCalculate < c.IdCalculate)))) END AS CalculateNumber,
+    CAST(NULL AS int) AS GP_UID,
     v.idEstDoc AS idAutoDoc, v.AutoDocNo AS DocNo, v.AutoDocNo AS TempDocNo, d.DocOpCode
 FROM GoodRecDlvV v
 JOIN Inventory i ON i.InvCode = v.InvCode
@@ -921,5 +926,19 @@ BEGIN
         WHERE h.idEstDoc IS NOT NULL AND d.idRD > @idRD AND d.RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
     END
     RETURN 0
+END
+GO
+-- A pricing run deleted (frmCalcDelete) takes back what it priced: the deliveries priced at the average of its category in the year, dated after
+-- the category's last run left and up to its date, still without voucher, are unpriced.
+CREATE TRIGGER INA_trCalculateHistoryDel ON INA_CalculateHistory AFTER DELETE
+AS
+BEGIN
+CREATE TABLE #RunDel (CatCode int, FinancYear smallint, CalculateDate int)
+INSERT INTO #RunDel (CatCode, FinancYear, CalculateDate) SELECT CatCode, FinancYear, CalculateDate FROM deleted
+UPDATE GoodRecDlv SET Fee = NULL, Price = NULL
+WHERE RD_UID IN (SELECT v.RD_UID FROM GoodRecDlvV v JOIN #RunDel d ON d.CatCode = v.CatCode AND CAST(d.FinancYear AS nvarchar(4)) = v.FinancYear
+    WHERE v.RDType = 2 AND v.PricingType = 2 AND v.idEstDoc IS NULL AND v.RDDate <= d.CalculateDate
+        AND v.RDDate > ISNULL((SELECT MAX(c.CalculateDate) FROM INA_CalculateHistory c WHERE c.CatCode = d.CatCode AND c.FinancYear = d.FinancYear), 0))
+DROP TABLE #RunDel
 END
 GO

@@ -142,4 +142,33 @@ Public Class InvAccCosting3Tests
             InvAccCostingTests.Unissued(97331)
         End Try
     End Sub
+
+    ' Of the category's two pricing runs (1405/09/05 and 09/20) the last is deleted: the delivery of 09/11 it priced is unpriced again; the
+    ' earlier run, now the last, may be deleted in turn.
+    <Fact>
+    Public Sub LastPricingRunIsTakenBack()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9735, 97341)
+                   SQLLib.ExecuteX("Delete From INA_CalculateHistory Where CatCode = 9735" &
+                                   " Insert Into INA_CalculateHistory (CalculateDate, CalculateNumber, strCalculateDate, UserCode, SysCode, CatCode, FinancYear) Values (" & DateConvert.DtoN("1405/09/05") & ", 1, N'1405/09/05', 1, 3, 9735, 1405)" &
+                                   " Insert Into INA_CalculateHistory (CalculateDate, CalculateNumber, strCalculateDate, UserCode, SysCode, CatCode, FinancYear) Values (" & DateConvert.DtoN("1405/09/20") & ", 2, N'1405/09/20', 1, 3, 9735, 1405)")
+               End Sub)
+        PricingTests.FromRibbon(Of frmCalcDelete)("برگشت قيمت گذاري مواد و كالا",
+                   Sub(F)
+                       Dim Runs = Function() Enumerable.Range(1, F.flxGood.Rows - 1).Where(Function(R) F.flxGood.TextMatrix(R, 2) = "9735").ToList()
+                       Assert.Equal(2, Runs().Count)
+                       F.flxGood.Row = Runs()(1)
+                       Members.Invoke(F.flxGood, "OnClick", EventArgs.Empty)
+                       Assert.False(F.cmdDelete.Enabled)
+                       F.flxGood.Row = Runs()(0)
+                       Members.Invoke(F.flxGood, "OnClick", EventArgs.Empty)
+                       Assert.Equal("2", F.flxGood.TextMatrix(F.flxGood.Row, 10))
+                       Assert.Empty(InvAccCostingTests.SayingYes(Sub() F.cmdDelete.PerformClick()).Where(Function(T) T <> "آيابراي حذف محاسبات مطمين هستيد؟"))
+                       Assert.Equal(1, Runs().Count)
+                       F.flxGood.Row = Runs()(0)
+                       Members.Invoke(F.flxGood, "OnClick", EventArgs.Empty)
+                       Assert.True(F.cmdDelete.Enabled)
+                   End Sub)
+        Assert.Equal("Null 200", String.Join(" ", SQLLib.SelectX("Select IsNull(Cast(Price As nvarchar(20)), 'Null') From GoodRecDlv Where RDNo Between 97341 And 97342 And RDType = 2 Or (RDNo = 97341 And GoodCode = N'9735-2') Order By RDType Desc").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0)))))
+    End Sub
 End Class
