@@ -942,3 +942,26 @@ WHERE RD_UID IN (SELECT v.RD_UID FROM GoodRecDlvV v JOIN #RunDel d ON d.CatCode 
 DROP TABLE #RunDel
 END
 GO
+-- 013 quantity correction (frmAmountUpdate)
+-- The lines of a receipt/delivery with its type and detail account; Allow tells why a line may not be corrected (empty: it may): its
+-- voucher is issued, it is invoiced, or later lines were taken from it (frmAmountUpdate).
+CREATE PROCEDURE INA_SelectGRD @FinancYear nvarchar(4), @InvCode int, @RDType smallint, @RDNo int
+AS
+SELECT v.idRD, v.RD_UID, v.TypeNo AS typeNo, v.RecDlvTypeDsc, ISNULL(v.DetailCode, 0) AS DetailCode, a.DetailAccDesc, v.GoodCode, v.GoodName, v.Amount AS amount,
+    CASE WHEN v.idEstDoc IS NOT NULL THEN N'سند حسابداري اين رسيد/تحويل صادر شده است'
+         WHEN EXISTS (SELECT 1 FROM factBilled f WHERE f.RD_UID = v.RD_UID) THEN N'اين قلم فاكتور شده است'
+         WHEN v.CompeletedAmount > 0 THEN N'از اين قلم برداشت شده است'
+         ELSE N'' END AS Allow
+FROM GoodRecDlvV v LEFT JOIN A_DetailAccIdent a ON a.DetailAccCode = v.DetailCode
+WHERE v.FinancYear = @FinancYear AND v.InvCode = @InvCode AND v.RDType = @RDType AND v.RDNo = @RDNo
+ORDER BY v.ItemRow, v.RD_UID
+GO
+-- A line's quantity corrected in place (frmAmountUpdate) moves its warehouse's stock by the difference.
+CREATE TRIGGER I_trGoodRecDlvAmount ON GoodRecDlv AFTER UPDATE
+AS
+    UPDATE GoodStock SET Stock = Stock + (SELECT SUM((i.Amount - d.Amount) * CASE WHEN i.RDType = 1 THEN 1 ELSE -1 END) FROM inserted i JOIN deleted d ON d.RD_UID = i.RD_UID
+        WHERE i.FinancYear = GoodStock.FinancYear AND i.InvCode = GoodStock.InvCode AND i.GoodCode = GoodStock.GoodCode
+            AND ISNULL(i.BatchNo, 0) = GoodStock.BatchNo AND ISNULL(i.BatchYear, i.FinancYear) = GoodStock.BatchYear)
+    WHERE EXISTS (SELECT 1 FROM inserted i JOIN deleted d ON d.RD_UID = i.RD_UID WHERE i.Amount <> d.Amount AND i.FinancYear = GoodStock.FinancYear
+        AND i.InvCode = GoodStock.InvCode AND i.GoodCode = GoodStock.GoodCode AND ISNULL(i.BatchNo, 0) = GoodStock.BatchNo AND ISNULL(i.BatchYear, i.FinancYear) = GoodStock.BatchYear)
+GO

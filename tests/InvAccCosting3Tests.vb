@@ -171,4 +171,30 @@ Public Class InvAccCosting3Tests
                    End Sub)
         Assert.Equal("Null 200", String.Join(" ", SQLLib.SelectX("Select IsNull(Cast(Price As nvarchar(20)), 'Null') From GoodRecDlv Where RDNo Between 97341 And 97342 And RDType = 2 Or (RDNo = 97341 And GoodCode = N'9735-2') Order By RDType Desc").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0)))))
     End Sub
+
+    ' A receipt's line of 10 is corrected to 8 (the warehouse's stock follows); a missing receipt number is refused first.
+    <Fact>
+    Public Sub ReceiptQuantityIsCorrected()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9736, 97351)
+                   SQLLib.ExecuteX("Delete From GoodStock Where GoodCode Like N'9736-%' Exec I_spDRInsert " & CInt(TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 97351")))
+               End Sub)
+        InvAccCostingTests.FromRibbon(Of frmAmountUpdate)("اصلاح اقلام رسيد / تحويل در حسابدارى انبار ...",
+                   Sub(F)
+                       F.opnObject(0).Checked = True
+                       F.txtObject(1).Text = "1"
+                       Assert.Equal({"لطفا شماره رسيد / تحويل را وارد نماييد"}, Dialogs.Answering(Sub() F.cmbAction(0).PerformClick()).ToArray())
+                       F.txtObject(3).Text = "97351"
+                       F.cmbAction(0).PerformClick()
+                       Assert.Equal("9736-1 9736-2", F.flxDetail.TextMatrix(1, 1) & " " & F.flxDetail.TextMatrix(2, 1))
+                       F.flxDetail.Select(1, 4)
+                       Assert.True(F.flxDetail.StartEditing(1, 4))
+                       F.flxDetail.EditText = "8"
+                       Assert.True(F.flxDetail.FinishEditing())
+                       Assert.Equal({"تغييرات انجام شده است"}, Dialogs.Answering(Sub() F.cmbAction(1).PerformClick()).ToArray())
+                       Assert.Equal("8", F.flxDetail.TextMatrix(1, 3))
+                   End Sub)
+        Assert.Equal(8.0, CDbl(TestDb.Scalar("Select Amount From GoodRecDlv Where RDType = 1 And RDNo = 97351 And GoodCode = N'9736-1'")))
+        Assert.Equal(8.0, CDbl(TestDb.Scalar("Select Stock From GoodStock Where InvCode = 1 And GoodCode = N'9736-1'")))
+    End Sub
 End Class
