@@ -197,4 +197,21 @@ Public Class InvAccCosting3Tests
         Assert.Equal(8.0, CDbl(TestDb.Scalar("Select Amount From GoodRecDlv Where RDType = 1 And RDNo = 97351 And GoodCode = N'9736-1'")))
         Assert.Equal(8.0, CDbl(TestDb.Scalar("Select Stock From GoodStock Where InvCode = 1 And GoodCode = N'9736-1'")))
     End Sub
+
+    ' The receipts and deliveries of a number range are listed per good with the running stock and its value (10 worth 1000, then 6 worth
+    ' 600 after a delivery of 4), the base the imported revised values are compared with.
+    <Fact>
+    Public Sub PricingAnalysisListsTheRunningStockAndValue()
+        Ui.Run(Sub() InvAccCostingTests.Seed(9737, 97361))
+        InvAccCostingTests.FromRibbon(Of frmGoodPricingCompare)("آنالیز قیمت گذاری رسید ها و تحویل های انبار",
+                   Sub(F)
+                       F.RadSelDocType.SelectedIndex = 1
+                       F.txtDocF.Text = "97361"
+                       F.txtDocTo.Text = "97362"
+                       Assert.Empty(InvAccCostingTests.SayingYes(Sub() F.CmdRet.PerformClick()))
+                       Dim V = F.GridRDView
+                       Assert.Equal("9737-1:10:1000 9737-1:6:600 9737-2:5:200", String.Join(" ", Enumerable.Range(0, V.RowCount).Where(Function(R) CStr(V.GetRowCellValue(R, "GoodCode")) Like "9737-*").
+                                    Select(Function(R) V.GetRowCellValue(R, "GoodCode") & ":" & V.GetRowCellValue(R, "Stock") & ":" & If(IsDBNull(V.GetRowCellValue(R, "Price")), "", CStr(V.GetRowCellValue(R, "StockPrice"))))))
+                   End Sub)
+    End Sub
 End Class

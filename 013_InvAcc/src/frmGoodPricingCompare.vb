@@ -631,7 +631,7 @@ L0:
         End If
     End Sub
 
-    Private Sub CmdExport_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CmdExport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdExport.Click
         Dim SaveFFD As New SaveFileDialog
         SaveFFD.Filter = "Excel files (*.xlsx)|*.xlsx"
         SaveFFD.Title = "ذخیره فایل اکسل"
