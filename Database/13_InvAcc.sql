@@ -371,6 +371,34 @@ BEGIN
     UPDATE GoodRecDlvH SET idEstDoc = NULL, AutoDocNo = NULL WHERE idEstDoc = @idAutoDoc
 END
 GO
+-- Receipts/deliveries evaluated (lines priced with their material, wage and overhead shares), priced in full and still without their
+-- voucher (frmDocControl modes 1 and 3). EstType 0: a standard evaluation (priced at the good's standard rate in force, frmUpdateStandardFee),
+-- 4: a process-technology evaluation (a product's lines priced by product costing, frmproductpricing).
+CREATE VIEW Ina_vuAdjustEvaluateControl
+AS
+SELECT h.idRD, h.FinancYear, h.RDType, h.InvCode, i.InvName, h.RDNo, h.TypeNo, t.RecDlvTypeDsc, h.RDDate, h.StrDate, t.momOpCode, b.DocDesc,
+    e.EstType, CASE WHEN e.EstType = 0 THEN N'ارزيابي استاندارد' ELSE N'قيمت گذاري محصول' END AS EstDesc, e.CatCode
+FROM (SELECT d.idRD, MIN(CASE WHEN s.GoodCode IS NULL THEN 4 ELSE 0 END) AS EstType, MIN(g.CatCode) AS CatCode
+      FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode
+      LEFT JOIN INA_StandardFee s ON s.FinancYear = d.FinancYear AND s.GoodCode = d.GoodCode AND s.StdMatShare IS NOT NULL
+      WHERE d.MatPrice IS NOT NULL GROUP BY d.idRD) e
+JOIN GoodRecDlvH h ON h.idRD = e.idRD
+JOIN Inventory i ON i.InvCode = h.InvCode
+JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo
+LEFT JOIN BaseDoc b ON b.OpCode = t.momOpCode
+WHERE h.idEstDoc IS NULL AND NOT EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD AND d.Price IS NULL)
+GO
+-- Deletes the evaluations of the receipts/deliveries in #idrds (frmDocControl mode 1): their evaluated lines are unpriced again (to be
+-- priced anew); one whose voucher is issued keeps its prices and is noted in its row; the others leave #idrds.
+CREATE PROCEDURE INA_spDeletePricing
+AS
+BEGIN
+    UPDATE #idrds SET note = N'سند آن صادر شده است' WHERE idrd IN (SELECT idRD FROM GoodRecDlvH WHERE idEstDoc IS NOT NULL)
+    UPDATE GoodRecDlv SET Fee = NULL, Price = NULL, MatPrice = NULL, WagePrice = NULL, OverPrice = NULL
+    WHERE MatPrice IS NOT NULL AND idRD IN (SELECT idrd FROM #idrds WHERE note IS NULL)
+    DELETE FROM #idrds WHERE note IS NULL
+END
+GO
 -- 013 period end
 -- Closings of warehouse operations: each up to a day number (frmInvClosing); a later closing may not go back before the last one.
 CREATE TABLE C_QueueCreateDate (
@@ -560,12 +588,17 @@ BEGIN
     RETURN 0
 END
 GO
--- Lines of receipts/deliveries whose warehouse voucher is issued, with the voucher (idAutoDoc, DocNo = TempDocNo); the pricing run
--- (CalculateNumber, GP_UID) is not kept per line here (frmDocDeleteDev, frmDocDelete, frmCalcDelete).
+-- Lines of receipts/deliveries whose warehouse voucher is issued, with the voucher (idAutoDoc, DocNo = TempDocNo) and, for a delivery priced
+-- at the average, the pricing run of its category that priced it (CalculateNumber: the first run of the year dated on or after it); GP_UID
+-- is not kept here (frmDocDeleteDev, frmDocDelete, frmCalcDelete).
 CREATE VIEW INA_vwGoodRDPriceDocDelFilter
 AS
 SELECT v.FinancYear, v.idRD AS IdRD, v.RD_UID, v.RDType, v.InvCode, i.InvName, v.RDNo, v.TypeNo, v.RecDlvTypeDsc, v.RDDate, v.StrDate, v.ItemRow,
-    v.GoodCode, v.GoodName, v.CountUnit, v.Amount, v.Fee, v.Price, g.CatCode, CAST(NULL AS int) AS CalculateNumber, CAST(NULL AS int) AS GP_UID,
+    v.GoodCode, v.GoodName, v.CountUnit, v.Amount, v.Fee, v.Price, g.CatCode,
+    CASE WHEN v.RDType = 2 AND v.PricingType = 2 THEN (SELECT c.CalculateNumber FROM INA_CalculateHistory c WHERE c.CatCode = g.CatCode
+        AND CAST(c.FinancYear AS nvarchar(4)) = v.FinancYear AND c.CalculateDate >= v.RDDate AND NOT EXISTS (SELECT 1 FROM INA_CalculateHistory e WHERE e.CatCode = c.CatCode
+        AND e.FinancYear = c.FinancYear AND e.CalculateDate >= v.RDDate AND (e.CalculateDate < c.CalculateDate OR (e.CalculateDate = c.CalculateDate AND e.IdCalculate < c.IdCalculate)))) END AS CalculateNumber,
+    CAST(NULL AS int) AS GP_UID,
     v.idEstDoc AS idAutoDoc, v.AutoDocNo AS DocNo, v.AutoDocNo AS TempDocNo, d.DocOpCode
 FROM GoodRecDlvV v
 JOIN Inventory i ON i.InvCode = v.InvCode
@@ -1226,4 +1259,165 @@ BEGIN
     END
     RETURN 0
 END
+GO
+-- 013 errors before pricing (frmCalcRemErrs)
+-- The first delivery of each good of a category (all: '%', else a list "code1, code2") and warehouse, up to a date, that leaves its stock
+-- negative (pricing cannot price it), with the later receipts of the good proposed to be dated back to it until they cover the shortfall:
+-- @Mode 1 the largest receipts first (fewest changes), 2 the nearest dates first. TypeID 2: the delivery, 1: a receipt with its new date
+-- (RDDatePos); Related names the delivery both belong to (frmCalcRemErrs).
+CREATE PROCEDURE Ina_SpCalcBeforErrorList @FinancYear nvarchar(4), @ToDate int, @CatCode int, @Mode smallint, @GoodList nvarchar(4000)
+AS
+BEGIN
+    CREATE TABLE #Mov (RD_UID int, RDType smallint, InvCode smallint, GoodCode nvarchar(30), RDDate int, Amount float, Stock float)
+    INSERT INTO #Mov (RD_UID, RDType, InvCode, GoodCode, RDDate, Amount, Stock)
+    SELECT v.RD_UID, v.RDType, v.InvCode, v.GoodCode, v.RDDate, v.Amount,
+        (SELECT SUM(CASE WHEN m.RDType = 1 THEN m.Amount ELSE -m.Amount END) FROM GoodRecDlvV m WHERE m.FinancYear = v.FinancYear AND m.InvCode = v.InvCode
+            AND m.GoodCode = v.GoodCode AND (m.RDDate < v.RDDate OR (m.RDDate = v.RDDate AND (m.RDType < v.RDType OR (m.RDType = v.RDType AND m.RD_UID <= v.RD_UID)))))
+    FROM GoodRecDlvV v JOIN Good g ON g.GoodCode = v.GoodCode
+    WHERE v.FinancYear = @FinancYear AND g.CatCode = @CatCode
+        AND (v.GoodCode LIKE @GoodList OR ',' + REPLACE(@GoodList, ' ', '') + ',' LIKE '%,' + v.GoodCode + ',%')
+    CREATE TABLE #Err (RD_UID int, InvCode smallint, GoodCode nvarchar(30), RDDate int, Short float)
+    INSERT INTO #Err (RD_UID, InvCode, GoodCode, RDDate, Short)
+    SELECT e.RD_UID, e.InvCode, e.GoodCode, e.RDDate, -e.Stock FROM #Mov e WHERE e.RDType = 2 AND e.Stock < 0 AND e.RDDate <= @ToDate
+        AND NOT EXISTS (SELECT 1 FROM #Mov f WHERE f.InvCode = e.InvCode AND f.GoodCode = e.GoodCode AND f.RDType = 2 AND f.Stock < 0
+            AND (f.RDDate < e.RDDate OR (f.RDDate = e.RDDate AND f.RD_UID < e.RD_UID)))
+    CREATE TABLE #Rec (Err int, RD_UID int, RDDate int)
+    INSERT INTO #Rec (Err, RD_UID, RDDate)
+    SELECT e.RD_UID, r.RD_UID, e.RDDate FROM #Err e JOIN #Mov r ON r.InvCode = e.InvCode AND r.GoodCode = e.GoodCode AND r.RDType = 1 AND r.RDDate > e.RDDate
+    WHERE ISNULL((SELECT SUM(p.Amount) FROM #Mov p WHERE p.InvCode = e.InvCode AND p.GoodCode = e.GoodCode AND p.RDType = 1 AND p.RDDate > e.RDDate
+        AND CASE WHEN @Mode = 1 THEN CASE WHEN p.Amount > r.Amount OR (p.Amount = r.Amount AND p.RD_UID < r.RD_UID) THEN 1 ELSE 0 END
+                 ELSE CASE WHEN p.RDDate < r.RDDate OR (p.RDDate = r.RDDate AND p.RD_UID < r.RD_UID) THEN 1 ELSE 0 END END = 1), 0) < e.Short
+    SELECT CAST(0 AS bit) AS Sel, v.GoodCode, v.GoodName, v.InvCode, y.Related, x.ErrDesc, v.Amount, v.StrDate AS RDDate, dbo.NtoD(x.NewDate) AS RDDatePos,
+        v.RDNo, v.TypeNo, CASE v.PricingType WHEN 0 THEN N'بدون قيمت گذاري' WHEN 1 THEN N'به مبلغ سند' ELSE N'ميانگين' END AS PricingTypeDesc,
+        v.Fee, CAST(NULL AS float) AS FeeMod, v.idRD AS IdRD, x.TypeID
+    FROM (SELECT e.RD_UID AS Err, e.RD_UID, 2 AS TypeID, e.RDDate AS NewDate, N'كاردكس منفي: كسري ' + CAST(e.Short AS nvarchar(20)) AS ErrDesc FROM #Err e
+          UNION ALL
+          SELECT r.Err, r.RD_UID, 1, r.RDDate, N'انتقال رسيد به تاريخ تحويل' FROM #Rec r) x
+    JOIN (SELECT e.RD_UID AS Err, d.GoodCode + N' - ' + d.RecDlvTypeDsc + N' ' + CAST(d.RDNo AS nvarchar(10)) + N' - ' + d.StrDate AS Related
+          FROM #Err e JOIN GoodRecDlvV d ON d.RD_UID = e.RD_UID) y ON y.Err = x.Err
+    JOIN GoodRecDlvV v ON v.RD_UID = x.RD_UID
+    ORDER BY v.GoodCode, v.InvCode, y.Related, x.TypeID DESC, v.RDDate
+END
+GO
+-- Issues again the warehouse voucher of a receipt/delivery whose voucher is issued (its date or lines changed): the old one is deleted and
+-- a new one made on its own date by the same user (frmCalcRemErrs, frmBatchUpdate); one without voucher is left alone.
+CREATE PROCEDURE INA_RenewInvDocuments @idRD int
+AS
+BEGIN
+    DECLARE @idAutoDoc int, @FinancYear nvarchar(4), @SysCode smallint, @UserCode int, @R int
+    SELECT @idAutoDoc = h.idEstDoc, @FinancYear = h.FinancYear FROM GoodRecDlvH h WHERE h.idRD = @idRD
+    IF @idAutoDoc IS NULL RETURN 0
+    SELECT @SysCode = SysCode, @UserCode = UserCode FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+    EXEC INA_spDeleteDocWithIdRD @idAutoDoc
+    SET @R = 0
+    EXEC @R = INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @SysCode, @UserCode, @idRD
+    RETURN @R
+END
+GO
+-- A receipt/delivery may not be dated back before a stocktaking of its warehouse in the year (I_InvVerify.ToDate after its new date), as
+-- I_AllowChangeGLVH tells the voucher screen; frmCalcRemErrs disables it while it dates receipts back.
+CREATE TRIGGER Trg_CheckInvVerify ON GoodRecDlvH AFTER UPDATE
+AS
+IF EXISTS (SELECT 1 FROM inserted i JOIN deleted d ON d.idRD = i.idRD JOIN I_InvVerify v ON v.InvCode = i.InvCode AND v.FinancYear = i.FinancYear
+    WHERE i.RDDate <> d.RDDate AND v.ToDate > i.RDDate)
+BEGIN
+    RAISERROR (N'تاريخ رسيد/تحويل قبل از انبارگرداني انبار است', 16, 1)
+    ROLLBACK TRANSACTION
+END
+GO
+-- 013 purchase cost evaluation (frmEvaluateGoodRdPricd)
+-- Invoice types (17_Managment.sql keeps a guarded copy that is then skipped). PricingMask: what of a purchase invoice line's price its receipt
+-- line takes when the purchase cost is evaluated: 1 the line's price, 2 its share of the invoice's additions, 4 less its share of the reductions (0: none).
+IF OBJECT_ID('FactType') IS NULL
+CREATE TABLE FactType (
+    TypeNo smallint NOT NULL PRIMARY KEY,
+    TypeDsc nvarchar(50) NOT NULL,
+    CopyTo nvarchar(50) NULL,
+    OK1 nvarchar(50) NULL,
+    OK2 nvarchar(50) NULL,
+    OK3 nvarchar(50) NULL,
+    OK4 nvarchar(50) NULL,
+    OK5 nvarchar(50) NULL,
+    PricingMask smallint NOT NULL DEFAULT 0
+)
+GO
+-- Lines of purchase invoices (types with a PricingMask) that carry a receipt line (FactItem1.RD_UID), with the line's finished price by its
+-- type's mask (shares in proportion to the line's price) and the receipt line's current price; FactNo is filled once the receipt line
+-- carries the finished price (frmEvaluateGoodRdPricd).
+CREATE VIEW ina_vuEvaluatePrice
+AS
+SELECT '0' AS Selected, f.idFact AS IdFact, N'فاكتور ' + CAST(f.FactNo AS nvarchar(10)) AS FactNoDesc, t.TypeDsc, f.StrDate AS FactDateDesc,
+    a.DetailAccDesc, i.InvName AS Inv, r.RecDlvTypeDsc + N' ' + CAST(r.RDNo AS nvarchar(10)) AS RDType, r.GoodCode, r.GoodName, p.FinishedPrice,
+    r.Price AS CurrentPrice, CASE WHEN ROUND(r.Price, 0) = p.FinishedPrice THEN f.FactNo END AS FactNo, f.FactDate, f.FinancYear, f.TypeNo, r.RD_UID
+FROM (SELECT x.TypeNo, x.FinancYear, x.FactNo, x.RD_UID, ROUND(CASE WHEN t.PricingMask & 1 = 1 THEN ISNULL(x.Price, 0) ELSE 0 END
+        + CASE WHEN t.PricingMask & 2 = 2 AND s.Total <> 0 THEN ISNULL(f.AddTotal, 0) * ISNULL(x.Price, 0) / s.Total ELSE 0 END
+        - CASE WHEN t.PricingMask & 4 = 4 AND s.Total <> 0 THEN ISNULL(f.RedTotal, 0) * ISNULL(x.Price, 0) / s.Total ELSE 0 END, 0) AS FinishedPrice
+      FROM FactItem1 x JOIN Fact f ON f.TypeNo = x.TypeNo AND f.FinancYear = x.FinancYear AND f.FactNo = x.FactNo JOIN FactType t ON t.TypeNo = x.TypeNo
+      JOIN (SELECT TypeNo, FinancYear, FactNo, SUM(ISNULL(Price, 0)) AS Total FROM FactItem1 GROUP BY TypeNo, FinancYear, FactNo) s
+        ON s.TypeNo = x.TypeNo AND s.FinancYear = x.FinancYear AND s.FactNo = x.FactNo
+      WHERE t.PricingMask > 0 AND x.RD_UID IS NOT NULL) p
+JOIN Fact f ON f.TypeNo = p.TypeNo AND f.FinancYear = p.FinancYear AND f.FactNo = p.FactNo
+JOIN FactType t ON t.TypeNo = f.TypeNo
+JOIN GoodRecDlvV r ON r.RD_UID = p.RD_UID
+JOIN Inventory i ON i.InvCode = r.InvCode
+LEFT JOIN A_DetailAccIdent a ON a.DetailAccCode = f.DetailCode1
+GO
+-- Prices the receipt lines of the invoices in #Fact (IdFact) at the invoice's finished price (ina_vuEvaluatePrice) and issues again the
+-- voucher of a receipt already issued (INA_RenewInvDocuments) (frmEvaluateGoodRdPricd).
+CREATE PROCEDURE Fact_GoodRecDlvUpdateBatch @SysCode smallint, @UserCode int
+AS
+BEGIN
+    DECLARE @idRD int, @R int
+    UPDATE GoodRecDlv SET
+        Price = (SELECT MAX(e.FinishedPrice) FROM ina_vuEvaluatePrice e WHERE e.RD_UID = GoodRecDlv.RD_UID AND e.IdFact IN (SELECT IdFact FROM #Fact)),
+        Fee = (SELECT MAX(e.FinishedPrice) FROM ina_vuEvaluatePrice e WHERE e.RD_UID = GoodRecDlv.RD_UID AND e.IdFact IN (SELECT IdFact FROM #Fact)) / NULLIF(Amount, 0)
+    WHERE RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
+    SELECT @idRD = MIN(d.idRD) FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+    WHERE h.idEstDoc IS NOT NULL AND d.RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        EXEC @R = INA_RenewInvDocuments @idRD
+        IF @R <> 0 RETURN @R
+        SELECT @idRD = MIN(d.idRD) FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+        WHERE h.idEstDoc IS NOT NULL AND d.idRD > @idRD AND d.RD_UID IN (SELECT e.RD_UID FROM ina_vuEvaluatePrice e WHERE e.IdFact IN (SELECT IdFact FROM #Fact))
+    END
+    RETURN 0
+END
+GO
+-- A pricing run deleted (frmCalcDelete) takes back what it priced: the deliveries priced at the average of its category in the year, dated after
+-- the category's last run left and up to its date, still without voucher, are unpriced.
+CREATE TRIGGER INA_trCalculateHistoryDel ON INA_CalculateHistory AFTER DELETE
+AS
+BEGIN
+CREATE TABLE #RunDel (CatCode int, FinancYear smallint, CalculateDate int)
+INSERT INTO #RunDel (CatCode, FinancYear, CalculateDate) SELECT CatCode, FinancYear, CalculateDate FROM deleted
+UPDATE GoodRecDlv SET Fee = NULL, Price = NULL
+WHERE RD_UID IN (SELECT v.RD_UID FROM GoodRecDlvV v JOIN #RunDel d ON d.CatCode = v.CatCode AND CAST(d.FinancYear AS nvarchar(4)) = v.FinancYear
+    WHERE v.RDType = 2 AND v.PricingType = 2 AND v.idEstDoc IS NULL AND v.RDDate <= d.CalculateDate
+        AND v.RDDate > ISNULL((SELECT MAX(c.CalculateDate) FROM INA_CalculateHistory c WHERE c.CatCode = d.CatCode AND c.FinancYear = d.FinancYear), 0))
+DROP TABLE #RunDel
+END
+GO
+-- 013 quantity correction (frmAmountUpdate)
+-- The lines of a receipt/delivery with its type and detail account; Allow tells why a line may not be corrected (empty: it may): its
+-- voucher is issued, it is invoiced, or later lines were taken from it (frmAmountUpdate).
+CREATE PROCEDURE INA_SelectGRD @FinancYear nvarchar(4), @InvCode int, @RDType smallint, @RDNo int
+AS
+SELECT v.idRD, v.RD_UID, v.TypeNo AS typeNo, v.RecDlvTypeDsc, ISNULL(v.DetailCode, 0) AS DetailCode, a.DetailAccDesc, v.GoodCode, v.GoodName, v.Amount AS amount,
+    CASE WHEN v.idEstDoc IS NOT NULL THEN N'سند حسابداري اين رسيد/تحويل صادر شده است'
+         WHEN EXISTS (SELECT 1 FROM factBilled f WHERE f.RD_UID = v.RD_UID) THEN N'اين قلم فاكتور شده است'
+         WHEN v.CompeletedAmount > 0 THEN N'از اين قلم برداشت شده است'
+         ELSE N'' END AS Allow
+FROM GoodRecDlvV v LEFT JOIN A_DetailAccIdent a ON a.DetailAccCode = v.DetailCode
+WHERE v.FinancYear = @FinancYear AND v.InvCode = @InvCode AND v.RDType = @RDType AND v.RDNo = @RDNo
+ORDER BY v.ItemRow, v.RD_UID
+GO
+-- A line's quantity corrected in place (frmAmountUpdate) moves its warehouse's stock by the difference.
+CREATE TRIGGER I_trGoodRecDlvAmount ON GoodRecDlv AFTER UPDATE
+AS
+    UPDATE GoodStock SET Stock = Stock + (SELECT SUM((i.Amount - d.Amount) * CASE WHEN i.RDType = 1 THEN 1 ELSE -1 END) FROM inserted i JOIN deleted d ON d.RD_UID = i.RD_UID
+        WHERE i.FinancYear = GoodStock.FinancYear AND i.InvCode = GoodStock.InvCode AND i.GoodCode = GoodStock.GoodCode
+            AND ISNULL(i.BatchNo, 0) = GoodStock.BatchNo AND ISNULL(i.BatchYear, i.FinancYear) = GoodStock.BatchYear)
+    WHERE EXISTS (SELECT 1 FROM inserted i JOIN deleted d ON d.RD_UID = i.RD_UID WHERE i.Amount <> d.Amount AND i.FinancYear = GoodStock.FinancYear
+        AND i.InvCode = GoodStock.InvCode AND i.GoodCode = GoodStock.GoodCode AND ISNULL(i.BatchNo, 0) = GoodStock.BatchNo AND ISNULL(i.BatchYear, i.FinancYear) = GoodStock.BatchYear)
 GO
