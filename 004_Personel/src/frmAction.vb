@@ -275,14 +275,14 @@ Friend Class frmAction
                 Exit Sub
             End If
         End If
-        cond = " PCode = " & SqlNumber(Pcode.Text)
+        ' The person is found in the list of active staff, which stays whole for the move to the next one after a save.
+        Dim Found As Integer = PId.Find("Pcode", Val(Pcode.Text))
 
-        PId.DataSource = JMPUB.SQLLib.UseX("P_Personel", " IdLeaveCause is null And " & cond, , " Pcode ")
-
-        If PId.Count = 0 Then
+        If Found < 0 Then
             JMPUB.Message.Msg("كد پرسنلي معتبر وارد كنيد")
             Pcode.Text = "" : Family.Text = "" : Pcode.Focus() : Exit Sub
         Else
+            PId.Position = Found
             Family.Text = Trim(PId.Current("LNAME")) & " " & Trim(PId.Current("FNAME"))
         End If
 
