@@ -581,3 +581,20 @@ LEFT JOIN CompanyPersonIdent CP ON CP.CompanyCode = F.DetailCode1
 GO
 INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, viewAlias, indivFlag, viewClass, Status, suppDetail, Description) VALUES (501035, N'وضعيت توزيع فاكتورهاي فروش', '501035.rpt', '\..\Indiv\', 'Sal_vuFactDist', 'V', 0, 1, 0, 0, N'فاكتورهاي فروش با مسير، تاريخ، تحويل دهنده و تحويل گيرنده توزيع')
 GO
+-- 600103: the staff range of Personel's automatic orders (frmAutoSalaryOrder); the caller appends the WHERE of the returned SELECT
+-- to its INSERT from p_vwAutoSalaryOrder_V1 and reads pCode from the SELECT.
+INSERT INTO Z_Report (reportId, reportName, fileName, path, viewName, indivFlag, viewClass, Status, suppDetail, Description) VALUES (600103, N'تعيين محدوده احكام خودكار', NULL, '------', 'p_vwAutoSalaryOrder_V1', 2, 1, 0, 0, N'فیلتر كاركنان احكام خودكار')
+GO
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 1, 'pCode', N'كد پرسنلي', 1, 7, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 2, 'Fname', N'نام', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 3, 'Lname', N'نام خانوادگي', 2, 8, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 4, 'CostCode', N'مركز هزينه', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 5, 'DepId', N'واحد سازماني', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 6, 'AstGroupCode', N'گروه هزينه', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 7, 'EmpType', N'نوع استخدام', 1, 1, 1, NULL)
+INSERT INTO Z_ReportField (reportId, sequence, fieldName, persianName, typeId, defaultOperatorId, fieldClass, searchFieldType) VALUES (600103, 8, 'SalaryType', N'نوع حقوق', 1, 1, 1, NULL)
+GO
+INSERT INTO Z_ReportFieldName (fieldName, persianName, typeId, translated)
+SELECT fieldName, MIN(persianName), MIN(typeId), 1 FROM Z_ReportField F WHERE reportId = 600103
+AND NOT EXISTS (SELECT 1 FROM Z_ReportFieldName N WHERE N.fieldName = F.fieldName) GROUP BY fieldName
+GO
