@@ -1,0 +1,79 @@
+Imports JMPUB
+Imports Xunit
+Imports Tests.SalaryJobsTests
+
+' 004_Personel's jobs from the ribbon's "پرسنلي" tab, as a user takes them with two or more staff (see SalaryJobsTests: codes 9951-9952, month 1405/1).
+Public Class PersonelJobsTests
+    Public Sub New()
+        Ui.Run(Sub() TestDb.LoggedIn())
+    End Sub
+
+    ' Work sheet: a code that is no employee is refused; after a save the next employee's code stands in the box, and his hours are saved in turn.
+    <Fact>
+    Public Sub WorkSheetMovesToTheNextEmployeeAfterASave()
+        TwoEmployees()
+        Dim Shown As String = ""
+        Dim Texts = OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
+                                                           Click(F, "m_new")
+                                                           Enter(F, "Pcode", "9950")
+                                                           Enter(F, "Pcode", "9951")
+                                                           Box(F, "Over").Text = "10"
+                                                           Click(F, "m_Save")
+                                                           Shown = Box(F, "Pcode").Text
+                                                           Enter(F, "Pcode", Shown)
+                                                           Box(F, "Night").Text = "12"
+                                                           Click(F, "m_Save")
+                                                       End Sub)
+        Assert.Equal({"كد پرسنلي معتبر وارد كنيد"}, Texts.ToArray)
+        Assert.Equal("9952", Shown)
+        Assert.Equal({"9951 10 0", "9952 0 12"}, Lines("Select Pcode, [Over], Night From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+        SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
+    End Sub
+
+    ' Automatic orders: the staff range chosen on the filter screen (report 600103, codes 9951 to 9951) alone gets a draft order.
+    <Fact>
+    Public Sub AutomaticOrdersTakeTheStaffRangeChosen()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا')")
+        Try
+            Dim Texts = OnScreen("پرسنلي", "توليد خودكار احكام", Sub(F)
+                                                                 CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956
+                                                                 Box(F, "OrderDate").Text = "1405/10/01"
+                                                                 Box(F, "ActDate").Text = "1405/10/01"
+                                                                 Box(F, "CalcDate").Text = "1405/10"
+                                                                 Click(F, "limitButton")
+                                                                 Dim G = Application.OpenForms.OfType(Of InvAcc.frmReportGenerator).Last
+                                                                 For Each C In {4, 5}
+                                                                     G.reportField.StartEditing(1, C)
+                                                                     G.reportField.EditText = "9951"
+                                                                     G.reportField.FinishEditing()
+                                                                 Next
+                                                                 G.returnButton.PerformClick()
+                                                                 Click(F, "save")
+                                                             End Sub)
+            Assert.Contains(Texts, Function(T) T.Contains("1   نفر ثبت پيش نويس انجام شد"))
+            Assert.Equal({"9951 1405 10"}, Lines("Select Pcode, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952)"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+        End Try
+    End Sub
+
+    ' Extra orders: "all" ticked and cleared again leaves the rows unticked; only the one ticked then (9952) is deleted.
+    <Fact>
+    Public Sub ExtraOrdersClearedFromAllAreKept()
+        TwoEmployees()
+        Dim Texts = OnScreen("پرسنلي", "حذف احكام حقوقي اضافي", Sub(F)
+                                                                    Box(F, "pcode1").Text = "9951"
+                                                                    Box(F, "Pcode2").Text = "9952"
+                                                                    Members.Invoke(Box(F, "Pcode2"), "OnLeave", EventArgs.Empty)
+                                                                    Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                    Assert.Equal(3, G.Rows)
+                                                                    Members.Invoke(Box(F, "ChkAll"), "OnClick", EventArgs.Empty)
+                                                                    Members.Invoke(Box(F, "ChkAll"), "OnClick", EventArgs.Empty)
+                                                                    G.SetCellCheck(Enumerable.Range(1, 2).Single(Function(R) G.get_TextMatrix(R, 2) = "9952"), 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
+                                                                    Click(F, "CmdOk")
+                                                                End Sub, True)
+        Assert.Contains("حذف انجام شد", Texts)
+        Assert.Equal({"9951"}, Lines("Select Pcode From P_SalaryOrderLast Where Pcode In (9951, 9952)"))
+    End Sub
+End Class
