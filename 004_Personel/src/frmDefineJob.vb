@@ -188,7 +188,9 @@ Err_Cmd_Save:
     Private Sub fgList_KeyPressEdit(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles fgList.KeyPressEdit
         If eventArgs.Col = clGroupCode Or eventArgs.Col = clExpyear Or eventArgs.Col = clBaseCode Then
             ' BaseCode, Expyear and GroupCode accept only number keys.
-            PrgKeyPress(AscW(eventArgs.KeyChar), KeyMode.KeyNumber)
+            Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
+            PrgKeyPress(KeyAscii, KeyMode.KeyNumber)
+            If KeyAscii = 0 Then eventArgs.Handled = True Else eventArgs.KeyChar = ChrW(KeyAscii)
         End If
     End Sub
 
