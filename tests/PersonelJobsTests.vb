@@ -76,4 +76,24 @@ Public Class PersonelJobsTests
         Assert.Contains("حذف انجام شد", Texts)
         Assert.Equal({"9951"}, Lines("Select Pcode From P_SalaryOrderLast Where Pcode In (9951, 9952)"))
     End Sub
+
+    ' Job definitions: a letter typed into a job's code is refused (the save of every row would fail on it); two jobs typed are saved.
+    <Fact>
+    Public Sub JobCodesTakeDigitsOnly()
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 4 And BaseCode In (9982, 9983)")
+        Dim Texts = OnScreen("پرسنلي", "فرم شناسايي مشاغل", Sub(F)
+                                                                Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                For Each Job In {"9982|حسابدار", "9983|راننده"}
+                                                                    Click(F, "_Command1_3")
+                                                                    G.Select(G.Rows - 1, 0)
+                                                                    Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("a"c))
+                                                                    Assert.Null(G.Editor)
+                                                                    TypeCell(G, G.Rows - 1, 0, Job.Split("|"c)(0))
+                                                                    TypeCell(G, G.Rows - 1, 1, Job.Split("|"c)(1))
+                                                                Next
+                                                                Click(F, "_Command1_1")
+                                                            End Sub)
+        Assert.Equal({".اطلاعات ثبت گرديد"}, Texts.ToArray)
+        Assert.Equal({"9982 حسابدار", "9983 راننده"}, Lines("Select BaseCode, BaseDesc From P_Base Where BaseType = 4 And BaseCode In (9982, 9983) Order By BaseCode"))
+    End Sub
 End Class
