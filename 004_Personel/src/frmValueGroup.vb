@@ -138,7 +138,11 @@ Err:
     End Sub
 
     Private Sub fgList_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles fgList.KeyPressEdit
-        If e.Col = 12 Then Tools.PrgKeyPress(AscW(e.KeyChar), mduRS.KeyMode.kmNumeric)
+        If e.Col = 12 Then
+            Dim KeyAscii As Integer = AscW(e.KeyChar)
+            Tools.PrgKeyPress(KeyAscii, mduRS.KeyMode.kmNumeric)
+            If KeyAscii = 0 Then e.Handled = True Else e.KeyChar = ChrW(KeyAscii)
+        End If
 
     End Sub
     Private Sub frmBases_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
