@@ -96,4 +96,25 @@ Public Class PersonelJobsTests
         Assert.Equal({".اطلاعات ثبت گرديد"}, Texts.ToArray)
         Assert.Equal({"9982 حسابدار", "9983 راننده"}, Lines("Select BaseCode, BaseDesc From P_Base Where BaseType = 4 And BaseCode In (9982, 9983) Order By BaseCode"))
     End Sub
+
+    ' Leave balances: a letter typed into last year's leave is refused (the save of every row would fail on it); two employees' balances are saved.
+    <Fact>
+    Public Sub LeaveBalancesTakeDigitsOnly()
+        TwoEmployees()
+        Dim Texts = OnScreen("پرسنلي", "تطبیق اطلاعات مانده مرخصی", Sub(F)
+                                                                      Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                      For Each Emp In {"9951|24|8", "9952|16|4"}
+                                                                          Dim P = Emp.Split("|"c)
+                                                                          Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = P(0))
+                                                                          G.Select(R, 12)
+                                                                          Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("x"c))
+                                                                          Assert.Null(G.Editor)
+                                                                          TypeCell(G, R, 11, P(1))
+                                                                          TypeCell(G, R, 12, P(2))
+                                                                      Next
+                                                                      Click(F, "_Command1_1")
+                                                                  End Sub)
+        Assert.Equal({".اطلاعات ثبت گرديد"}, Texts.ToArray)
+        Assert.Equal({"9951 24 8", "9952 16 4"}, Lines("Select Pcode, RVac, LastVac From P_Personel Where Pcode In (9951, 9952) Order By Pcode"))
+    End Sub
 End Class
