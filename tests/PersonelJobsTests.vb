@@ -117,4 +117,26 @@ Public Class PersonelJobsTests
         Assert.Equal({".اطلاعات ثبت گرديد"}, Texts.ToArray)
         Assert.Equal({"9951 24 8", "9952 16 4"}, Lines("Select Pcode, RVac, LastVac From P_Personel Where Pcode In (9951, 9952) Order By Pcode"))
     End Sub
+
+    ' Work sheet with timed shifts (014's constants: shift type 2): the shift hours box shows, and the hours typed there are saved.
+    <Fact>
+    Public Sub WorkSheetSavesTheShiftHoursOfTimedShifts()
+        TwoEmployees()
+        Try
+            Assert.Equal({"ثبت شد"}, OnScreen("پيكربندي", "اطلاعات ثابت", Sub(F)
+                                                                         Box(F, "ShiftType").Text = "2"
+                                                                         Click(F, "cmdUpdate")
+                                                                     End Sub).ToArray)
+            OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
+                                                  Click(F, "m_new")
+                                                  Enter(F, "Pcode", "9951")
+                                                  Assert.True(CType(Box(F, "ShiftTime"), Control).Visible)
+                                                  Box(F, "ShiftTime").Text = "12"
+                                                  Click(F, "m_Save")
+                                              End Sub)
+            Assert.Equal({"12"}, Lines("Select ShiftTime From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode = 9951"))
+        Finally
+            SQLLib.ExecuteX("Update P_Constant Set ShiftType = 0 Delete From P_Action Where Pcode In (9951, 9952)")
+        End Try
+    End Sub
 End Class
