@@ -73,6 +73,8 @@ Friend Class frmAutoSalaryOrder
         OrderType.DataSource = dtcOrderTypeSource
 
         ExpireDateStr.Text = "____/__/__"
+        ' The range starts as all staff, as its label says, not as the filter a report screen left behind.
+        Dsc_Srch.fvpDesc = ""
 
         AutoDelay.CheckState = CheckState.Unchecked
 
