@@ -30,7 +30,7 @@ Public Class PersonelJobsTests
         SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
     End Sub
 
-    ' Automatic orders: the staff range chosen on the filter screen (report 600103, codes 9951 to 9951) alone gets a draft order.
+    ' Automatic orders: the staff range chosen on the filter screen (report 600103, codes 9951 to 9951) alone gets a draft order; opened again, all staff do.
     <Fact>
     Public Sub AutomaticOrdersTakeTheStaffRangeChosen()
         TwoEmployees()
@@ -53,6 +53,16 @@ Public Class PersonelJobsTests
                                                              End Sub)
             Assert.Contains(Texts, Function(T) T.Contains("1   نفر ثبت پيش نويس انجام شد"))
             Assert.Equal({"9951 1405 10"}, Lines("Select Pcode, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952)"))
+            ' Opened again, the screen takes all staff, as its range label says.
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+            OnScreen("پرسنلي", "توليد خودكار احكام", Sub(F)
+                                                     CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956
+                                                     Box(F, "OrderDate").Text = "1405/10/01"
+                                                     Box(F, "ActDate").Text = "1405/10/01"
+                                                     Box(F, "CalcDate").Text = "1405/10"
+                                                     Click(F, "save")
+                                                 End Sub)
+            Assert.Equal({"9951", "9952"}, Lines("Select Pcode From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
         Finally
             SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
         End Try
@@ -137,6 +147,38 @@ Public Class PersonelJobsTests
             Assert.Equal({"12"}, Lines("Select ShiftTime From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode = 9951"))
         Finally
             SQLLib.ExecuteX("Update P_Constant Set ShiftType = 0 Delete From P_Action Where Pcode In (9951, 9952)")
+        End Try
+    End Sub
+
+    ' Draft approval: drafts made for both employees on the automatic orders screen, all ticked; 9952's month (1405/10) already has its payroll,
+    ' so his draft is refused and stays, and the approval goes on for 9951, whose draft becomes his final order.
+    <Fact>
+    Public Sub DraftsAreApprovedButForAMonthAlreadyPaid()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا') " &
+                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9952, 0, N'1002', 60000000, 54000000)")
+        Try
+            OnScreen("پرسنلي", "توليد خودكار احكام", Sub(F)
+                                                     CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956
+                                                     Box(F, "OrderDate").Text = "1405/10/01"
+                                                     Box(F, "ActDate").Text = "1405/10/01"
+                                                     Box(F, "CalcDate").Text = "1405/10"
+                                                     Click(F, "save")
+                                                 End Sub)
+            Dim Texts = OnScreen("پرسنلي", "تاييد احكام پيش نويس", Sub(F)
+                                                                    Box(F, "Pcode1").Text = "9951"
+                                                                    Box(F, "Pcode2").Text = "9952"
+                                                                    Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                                    Assert.Equal(3, CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic).Rows)
+                                                                    Click(F, "cmdAll")
+                                                                    Click(F, "CmdOk")
+                                                                End Sub, True)
+            Assert.Contains(Texts, Function(T) T.StartsWith(" براي ماه 1405/10") AndAlso T.Contains("9952تائيد نشد"))
+            Assert.Contains(" براي 1 نفر تائيد احكام انجام شد", Texts)
+            Assert.Equal({"9951 1405 10"}, Lines("Select Pcode, CalcYear, CalcMonth From P_SalaryOrderLast Where Pcode In (9951, 9952) And CalcMonth = 10"))
+            Assert.Equal({"9952"}, Lines("Select Pcode From P_PreSalaryOrder Where Pcode In (9951, 9952)"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Fish Where Yeeaar = 1405 And Moonth = 10 And Pcode = 9952")
         End Try
     End Sub
 End Class
