@@ -723,6 +723,30 @@ SELECT @Yeeaar AS Yeeaar, @Moonth AS Moonth, COUNT(*) AS Num, SUM(ISNULL(F.Gross
        @Bank AS Bank, @DocDate AS DocDate, @Account AS Account, @Branch AS Branch, @CheqSerial AS CheqSerial, @CheqDate AS CheqDate, @PayKind AS PayKind, @PayType AS PayType
 FROM P_Fish F WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth
 GO
+-- The tax disk's bonus variant (its type list's second item): the same three files from the year's bonus rows of the month (P_PGift).
+-- WP.TXT: the staff paid a bonus.
+CREATE PROCEDURE QR94_Gift @Yeeaar int, @Moonth int
+AS
+SELECT P.NationalID, P.Fname, P.Lname, P.Pname, ISNULL(P.IdNo, '') AS IdNo, P.BDatestr, P.BPlace, P.IdPlace, ISNULL(G.BaseDesc, '') AS Education, P.EmployDatestr, P.Pcode
+FROM P_PGift F JOIN P_Personel P ON P.Pcode = F.Pcode LEFT JOIN P_Base G ON G.idBase = P.idGradCode
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth ORDER BY P.Pcode
+GO
+-- WH<yyyymm>.TXT: one line a bonus in QR91_02's columns: days counted, no fixed pay or overtime, the bonus as other pay and gross, no
+-- insurance, the bonus above its tax-free part as taxable income, its tax.
+CREATE PROCEDURE QR91_Gift @Yeeaar int, @Moonth int
+AS
+SELECT P.NationalID, F.Yeeaar, F.Moonth, ISNULL(F.ActDay, 0) AS WorkDays, 0 AS WorkPay, 0 AS OverPay, ISNULL(F.Gift3, 0) AS NCIn, ISNULL(F.Gift3, 0) AS GrossPay,
+       0 AS EmpIns, ISNULL(F.Gift3, 0) - ISNULL(F.NTax, 0) AS TaxIncome, ISNULL(F.Tax, 0) AS Tax
+FROM P_PGift F JOIN P_Personel P ON P.Pcode = F.Pcode
+WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth ORDER BY F.Pcode
+GO
+-- WK<yyyymm>.TXT: QR91_05's summary line over the bonus rows.
+CREATE PROCEDURE QR91_Gift_Sum @Yeeaar int, @Moonth int, @Bank int, @DocDate nvarchar(10), @Account nvarchar(40), @Branch nvarchar(40), @CheqSerial nvarchar(40), @CheqDate nvarchar(10), @PayKind int, @PayType int
+AS
+SELECT @Yeeaar AS Yeeaar, @Moonth AS Moonth, COUNT(*) AS Num, SUM(ISNULL(F.Gift3, 0)) AS GrossPay, SUM(ISNULL(F.Gift3, 0) - ISNULL(F.NTax, 0)) AS TaxIncome, SUM(ISNULL(F.Tax, 0)) AS Tax,
+       @Bank AS Bank, @DocDate AS DocDate, @Account AS Account, @Branch AS Branch, @CheqSerial AS CheqSerial, @CheqDate AS CheqDate, @PayKind AS PayKind, @PayType AS PayType
+FROM P_PGift F WHERE F.Yeeaar = @Yeeaar AND F.Moonth = @Moonth
+GO
 -- Insurance disk (frmMakeInsDisk). QR60_01: the month's staff whose insurance number, insurance job code or national ID (10 digits) is missing.
 CREATE VIEW QR60_01 AS
 SELECT F.Yeeaar, F.Moonth, F.InsurBranch, P.Pcode, P.Fname, P.Lname, P.InsurNo, P.JobInit, P.NationalID

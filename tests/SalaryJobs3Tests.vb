@@ -1,0 +1,61 @@
+Imports JMPUB
+Imports Xunit
+Imports Tests.SalaryJobsTests
+
+' More of 015_Salary's jobs (see SalaryJobsTests, SalaryJobs2Tests): staff codes 9951-9952, the year 1405's bonus.
+Public Class SalaryJobs3Tests
+    Public Sub New()
+        Ui.Run(Sub() TestDb.LoggedIn())
+    End Sub
+
+    ' The tax disk's independent bonus (its type list's second item): the year's bonus calculated on the bonus screen is written as the staff
+    ' (WP), one line a bonus with its taxable part above the tax-free amount (WH) and the summary with the payment typed (WK).
+    <Fact>
+    Public Sub TaxDiskWritesTheBonusFiles()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 7 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (7, 9951, N'ليسانس') " &
+            "Update P_Personel Set Pname = N'حسن', IdNo = N'12', BPlace = N'تهران', IdPlace = N'تهران', BDatestr = N'1370/01/01', EmployDatestr = N'1400/01/01', NationalID = N'001234567' + Cast(Pcode - 9950 As nvarchar(1)), " &
+            "idGradCode = (Select idBase From P_Base Where BaseType = 7 And BaseCode = 9951) Where Pcode In (9951, 9952)")
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "taxGiftDisk" & Process.GetCurrentProcess.Id)
+        IO.Directory.CreateDirectory(Dir)
+        Try
+            OnScreen("حقوق و دستمزد", "محاسبه عيدي", Sub(F)
+                                                     Box(F, "yeeaar").Text = "1405"
+                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                     CType(Box(F, "OptAll"), RadioButton).Checked = True
+                                                     CType(Box(F, "OptCalcTypeEmp"), RadioButton).Checked = True
+                                                     Box(F, "MaxGift").Text = "0"
+                                                     Box(F, "MaxTax").Text = "100000000"
+                                                     Click(F, "m_save")
+                                                 End Sub, True)
+            Dim Texts = OnScreen("حقوق و دستمزد", "ساخت دیسک مالیات", Sub(F)
+                                                                      Box(F, "TxtYeeaar").Text = "1405"
+                                                                      CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                                      CType(Box(F, "CmbType"), ComboBox).SelectedIndex = 1
+                                                                      CType(Box(F, "cmbTaxBank"), ComboBox).SelectedIndex = 2
+                                                                      CType(Box(F, "CmbTaxPay"), ComboBox).SelectedIndex = 0
+                                                                      CType(Box(F, "CmbTaxPayType"), ComboBox).SelectedIndex = 2
+                                                                      Box(F, "txtaccount").Text = "1234"
+                                                                      Box(F, "txtshobeh").Text = "مركزي"
+                                                                      Box(F, "txtCheqSerial").Text = "5566"
+                                                                      Box(F, "txtcheqDate").Text = "1405/12/20"
+                                                                      CType(Members.Field(F, "_FolderBrowserDialogTextDBF"), FolderBrowserDialog).SelectedPath = Dir
+                                                                      Dialogs.Answering(Of Form)(Sub() Click(F, "m_Save"), Sub(D As Form)
+                                                                                                                              If D.GetType.Name <> "FrmDiskinf" Then
+                                                                                                                                  D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick()
+                                                                                                                              Else
+                                                                                                                                  D.Close()
+                                                                                                                              End If
+                                                                                                                          End Sub)
+                                                                  End Sub)
+            Assert.Equal({"0012345671,علي,رضايي,حسن,12,1370/01/01,تهران,تهران,ليسانس,1400/01/01,9951", "0012345672,مريم,احمدي,حسن,12,1370/01/01,تهران,تهران,ليسانس,1400/01/01,9952"},
+                         IO.File.ReadAllLines(IO.Path.Combine(Dir, "WP.TXT")))
+            Assert.Equal({"0012345671,1405,12,365,0,0,200000000,200000000,0,100000000,10000000", "0012345672,1405,12,365,0,0,120000000,120000000,0,20000000,2000000"},
+                         IO.File.ReadAllLines(IO.Path.Combine(Dir, "WH140512.TXT")))
+            Assert.Equal({"1405,12,2,320000000,120000000,12000000,3," & Pub1.curDate & ",1234,مركزي,5566,1405/12/20,1,3"}, IO.File.ReadAllLines(IO.Path.Combine(Dir, "WK140512.TXT")))
+        Finally
+            SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405")
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
+End Class
