@@ -110,11 +110,13 @@ SELECT J.BaseCode, J.BaseDesc, G.BaseDesc AS GradName, J.idGradCode AS GradCode,
 FROM P_Base J LEFT JOIN P_Base G ON G.idBase = J.idGradCode AND G.BaseType = 7
 WHERE J.BaseType = 4
 GO
--- Staff whose last rank date (rtbDate, a day number) is at least @Months whole months before @Date; OverMonthNow is that count.
+-- Staff whose last rank date (rtbDate, a day number) is at least @Months whole months before @Date; OverMonthNow is that count; ExpLevel
+-- (the list's rank column) is the level of the order in force.
 CREATE FUNCTION P_fnRtbCheck (@Date int, @Months int)
 RETURNS TABLE
 AS
-RETURN (SELECT 0 AS IsSelected, Pcode, Fname, Lname, ISNULL(rtbOverMonth, 0) AS ExpLevel, dbo.NtoD(rtbDate) AS RtbDate, ISNULL(rtbOverMonth, 0) AS OverMonthSaved,
+RETURN (SELECT 0 AS IsSelected, Pcode, Fname, Lname,
+               ISNULL((SELECT O.EmpLevel FROM P_SalaryOrderLast O WHERE O.Pcode = P_Personel.Pcode AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P_Personel.Pcode)), 0) AS ExpLevel, dbo.NtoD(rtbDate) AS RtbDate, ISNULL(rtbOverMonth, 0) AS OverMonthSaved,
                (CAST(SUBSTRING(dbo.NtoD(@Date), 1, 4) AS int) - CAST(SUBSTRING(dbo.NtoD(rtbDate), 1, 4) AS int)) * 12
                + CAST(SUBSTRING(dbo.NtoD(@Date), 6, 2) AS int) - CAST(SUBSTRING(dbo.NtoD(rtbDate), 6, 2) AS int) AS OverMonthNow
         FROM P_Personel

@@ -58,4 +58,42 @@ Public Class SalaryJobs3Tests
             IO.Directory.Delete(Dir, True)
         End Try
     End Sub
+    ' The annual raise saved once is shown again with its calculation month (1405/02, not "1405/2_" in the month box's mask), so saving it again
+    ' with another rate replaces the drafts without the month retyped; the rank check shows the same saved fields, lists the staff due a rank
+    ' with their order's level, and the issue passes the screen's checks (it goes on to P_spIncOrderRotbeh, whose rank rule no code gives).
+    <Fact>
+    Public Sub AnnualRaiseAndRankCheckTakeTheSavedCalcMonth()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Insert Into P_Base (BaseType, BaseCode, BaseDesc) Select 2, 9954, N'استخدام' Where Not Exists (Select 1 From P_Base Where BaseType = 2) " &
+                        "Update P_SalaryOrderLast Set EmpLevel = 3 Where Pcode = 9951 Update P_Personel Set rtbDate = " & DateConvert.DtoN("1400/01/01") & ", rtbOverMonth = 12 Where Pcode = 9951")
+        Try
+            Dim Raise = Sub(Rate As String) OnScreen("پرسنلي", "افزايش سنواتي حقوق", Sub(F)
+                                                                                        If Rate = "10" Then Box(F, "CalcDate").Text = "1405/02"
+                                                                                        Box(F, "IncRate").Text = Rate
+                                                                                        Box(F, "IncAmount").Text = "0"
+                                                                                        Box(F, "MinDaySalary").Text = "2500000"
+                                                                                        Click(F, "m_Save")
+                                                                                    End Sub)
+            Raise("10")
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+            Raise("20")
+            Assert.Equal({"9951 96000000 1405 2", "9952 75000000 1405 2"}, Lines("Select Pcode, Sal1, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
+            Dim Listed As String() = Nothing
+            Dim Texts = OnScreen("پرسنلي", "فرم چک کردن مازاد رتبه پرسنل", Sub(F)
+                                                                                 Box(F, "Maskedbox1").Text = "1405/09/10"
+                                                                                 Click(F, "_Command1_2")
+                                                                                 Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                                 Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9951")
+                                                                                 Listed = {Box(F, "CalcDate").Text, G.get_TextMatrix(R, 4), G.get_TextMatrix(R, 6), G.get_TextMatrix(R, 7)}
+                                                                                 G.set_TextMatrix(R, 0, 1)
+                                                                                 Click(F, "_Command1_1")
+                                                                             End Sub)
+            Assert.Equal({"1405/02", "3", "12", "68"}, Listed)
+            Assert.DoesNotContain(".ماه محاسبه ميبايست وارد شود", Texts)
+            Assert.DoesNotContain(".ماه محاسبه اشتباه است", Texts)
+        Finally
+            SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_IncOrder Update P_Personel Set rtbDate = Null, rtbOverMonth = Null Where Pcode = 9951")
+        End Try
+    End Sub
 End Class

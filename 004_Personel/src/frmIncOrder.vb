@@ -51,7 +51,7 @@ Friend Class frmIncOrder
         If inco.Rows.Count <> 0 Then
             With inco
                 OrderNo.Text = .Rows(0).Item("OrderNo")
-                CalcDate.Text = .Rows(0).Item("calcyear") & "/" & .Rows(0).Item("CalcMonth")
+                CalcDate.Text = .Rows(0).Item("calcyear") & "/" & Format(.Rows(0).Item("CalcMonth"), "00")
                 ActDate.Text = DateConvert.NtoD(.Rows(0).Item("ActDate"))
                 ExpireDateStr.Text = .Rows(0).Item("ExpireDateStr")
                 OrderDate.Text = DateConvert.NtoD(.Rows(0).Item("OrderDate"))

@@ -125,7 +125,7 @@ Partial Friend Class frmRtbCheck
 		If Rso.Rows.Count Then
 			With Rso
 				OrderNo.Text = .Rows(0)("OrderNo")
-				CalcDate.Text = .Rows(0)("calcyear") & "/" & .Rows(0)("CalcMonth")
+				CalcDate.Text = .Rows(0)("calcyear") & "/" & Format(.Rows(0)("CalcMonth"), "00")
 				ActDate.Text = DateConvert.NtoD(.Rows(0)("ActDate"))
 				ExpireDateStr.Text = .Rows(0)("ExpireDateStr")
 				OrderDate.Text = DateConvert.NtoD(.Rows(0)("OrderDate"))
