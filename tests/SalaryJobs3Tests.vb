@@ -96,4 +96,33 @@ Public Class SalaryJobs3Tests
             SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_IncOrder Update P_Personel Set rtbDate = Null, rtbOverMonth = Null Where Pcode = 9951")
         End Try
     End Sub
+    ' The bank disk of a non-continuous item paid apart (Melli, the item chosen in its list): the month's amounts of that item to each account
+    ' of the bank, under the count and total line.
+    <Fact>
+    Public Sub NonContinuousBankDiskWritesTheItemsAmounts()
+        TwoEmployees()
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "ncDisk" & Process.GetCurrentProcess.Id)
+        IO.Directory.CreateDirectory(Dir)
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك ملي') " &
+                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 2, 9951, 0, 2, 5000000) " &
+                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 2, 9952, 0, 2, 3000000) " &
+                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 2, 9952, 0, 1, 7000000)")
+        Try
+            Dim Texts = OnScreen("حقوق و دستمزد", "ديسك بانك ملي - اقلام غيرمستمر", Sub(F)
+                                                                                    Box(F, "TxtYeeaar").Text = "1405"
+                                                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 1
+                                                                                    CType(Box(F, "BranchCode"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951"))
+                                                                                    Assert.Equal("كارانه", CType(Box(F, "cmbUsualtype"), ComboBox).Text)
+                                                                                    CType(Members.Field(F, "_FolderBrowserDialogTextDBF"), FolderBrowserDialog).SelectedPath = Dir
+                                                                                    Dialogs.Answering(Of Form)(Sub() Click(F, "m_saveText"), Sub(D) D.Controls.OfType(Of Button).First(Function(B) B.Text = "OK").PerformClick())
+                                                                                End Sub)
+            Dim File = IO.Path.Combine(Dir, "FL" & Pub1.curDate.Substring(2).Replace("/", "") & ".PAY")
+            Assert.True(IO.File.Exists(File), String.Join("|", Texts))
+            Assert.Equal({"0000000002000000008000000", "0000001001000000005000000", "0000001002000000003000000"}, IO.File.ReadAllLines(File))
+        Finally
+            SQLLib.ExecuteX("Delete From P_NCPayDef Where Yeeaar = 1405 And Moonth = 2")
+            IO.Directory.Delete(Dir, True)
+        End Try
+    End Sub
 End Class
