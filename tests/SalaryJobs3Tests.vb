@@ -125,4 +125,39 @@ Public Class SalaryJobs3Tests
             IO.Directory.Delete(Dir, True)
         End Try
     End Sub
+    ' Severance voucher from the salary tab's voucher screen (frmMakeDoc, type 5): the severance calculated for service typed on the tax
+    ' correction screen is posted from the cost group's severance account to the credit account typed, for the employee (605); the
+    ' accounts typed are kept with the month's rows and offered again.
+    <Fact>
+    Public Sub SeveranceVoucherFromTheVoucherScreen()
+        TwoEmployees()
+        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
+                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31102, N'بازخريد پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31102) " &
+                        "Update A_AstAccIdent Set AccCondition = 1 Where AstAccCode In (81101, 31102) Update p_DSalaryAcc1 Set Ast = 81101 Where FName = N'CostAmount'")
+        OnScreen("حقوق و دستمزد", "اصلاح اطلاعات مالياتي", Sub(F)
+                                                                Enter(F, "Pcode", "9952")
+                                                                Box(F, "txtTotalWork").Text = "2676.91"
+                                                                Click(F, "cmdsave")
+                                                            End Sub)
+        OnScreen("حقوق و دستمزد", "محاسبه بازخريد سنوات گروهي", Sub(F)
+                                                                    Box(F, "Yeeaar").Text = "1405"
+                                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                                                                    Click(F, "m_save")
+                                                                End Sub, True)
+        Dim Texts = OnScreen("حقوق و دستمزد", "سند بازخريد", Sub(F)
+                                                         F.Controls.Find("Yeeaar", True).Single.Text = "1405"
+                                                         CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
+                                                         Box(F, "AstCred").Text = "31102"
+                                                         Box(F, "DetailCred").Text = "0"
+                                                         Click(F, "m_save")
+                                                     End Sub, True)
+        Assert.Equal("سند حسابداري ثبت شد", Texts.Last)
+        Dim No = TestDb.Scalar("Select Max(DocNo) From P_BuyCost Where Yeeaar = 1405 And Moonth = 7")
+        Assert.Equal({"81101  60000000 0", "31102 9952 0 60000000", "605"},
+                     Lines("Select AstAccCode, DetailAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By CredPrice").
+                     Concat(Lines("Select DocOpCode From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No)).ToArray)
+        Dim Offered As String = Nothing
+        OnScreen("حقوق و دستمزد", "سند بازخريد", Sub(F) Offered = Box(F, "AstCred").Text)
+        Assert.Equal("31102", Offered)
+    End Sub
 End Class
