@@ -160,4 +160,29 @@ Public Class SalaryJobs3Tests
         OnScreen("حقوق و دستمزد", "سند بازخريد", Sub(F) Offered = Box(F, "AstCred").Text)
         Assert.Equal("31102", Offered)
     End Sub
+    ' Extra orders (Personel): "select all" ticked ticks every listed order, cleared it clears them (it ticked them all again), so nothing is
+    ' deleted until it is ticked again and the deletion confirmed.
+    <Fact>
+    Public Sub ExtraOrdersSelectAllTicksAndClears()
+        TwoEmployees()
+        Dim Ticked As New List(Of String)
+        Dim Texts = OnScreen("پرسنلي", "حذف احكام حقوقي اضافي", Sub(F)
+                                                                    Box(F, "pcode1").Text = "9951"
+                                                                    Box(F, "Pcode2").Text = "9952"
+                                                                    Members.Invoke(Box(F, "Pcode2"), "OnLeave", EventArgs.Empty)
+                                                                    Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                    Dim All = CType(Box(F, "ChkAll"), CheckBox)
+                                                                    Members.Invoke(All, "OnClick", EventArgs.Empty)
+                                                                    Ticked.Add(String.Join(" ", Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.get_TextMatrix(R, 1))))
+                                                                    Members.Invoke(All, "OnClick", EventArgs.Empty)
+                                                                    Ticked.Add(String.Join(" ", Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.get_TextMatrix(R, 1))))
+                                                                    Click(F, "CmdOk")
+                                                                    Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode In (9951, 9952)")))
+                                                                    Members.Invoke(All, "OnClick", EventArgs.Empty)
+                                                                    Click(F, "CmdOk")
+                                                                End Sub, True)
+        Assert.Equal({"True True", "False False"}, Ticked.ToArray)
+        Assert.Contains("لطفأ ابتدا رديف مورد نظر خود را انتخاب نماييد.", Texts)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_SalaryOrderLast Where Pcode In (9951, 9952)")))
+    End Sub
 End Class

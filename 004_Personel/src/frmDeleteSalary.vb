@@ -13,7 +13,7 @@ Friend Class frmDeleteSalary
         Dim r As Integer
         ' Row 0 is the header, so data rows start at 1.
         For r = 1 To fgPreSal.Rows - 1
-            fgPreSal.TextMatrix(r, 1) = FgChecked
+            fgPreSal.TextMatrix(r, 1) = IIf(ChkAll.Checked, FgChecked, "False")
         Next
     End Sub
 
