@@ -925,8 +925,10 @@ namespace C1.Win.C1FlexGrid
             return 0;
         }
         public void Subtotal(AggregateEnum f) => Subtotal(f, -1, -1, -1, -1, null);
-        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn) => Subtotal(f, level, groupOn, groupOn, totalOn, null);
-        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn, string caption) => Subtotal(f, level, groupOn, groupOn, totalOn, caption);
+        // groupOn: a group breaks where any column from the first scrollable one up to groupOn changes, and its row takes those columns' values (the caption at groupOn).
+        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn) => Subtotal(f, level, groupOn, totalOn, (string)null);
+        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn, string caption) { copyGroup = true; try { Subtotal(f, level, groupOn < 0 ? groupOn : Math.Min(cols.Fixed, groupOn), groupOn, totalOn, caption); } finally { copyGroup = false; } }
+        bool copyGroup;
         public void Subtotal(AggregateEnum f, int level, string groupOn, string totalOn) => Subtotal(f, level, cols.IndexOf(groupOn), cols.IndexOf(groupOn), cols.IndexOf(totalOn), null);
         public void Subtotal(AggregateEnum f, int level, string groupOn, string totalOn, string caption) => Subtotal(f, level, cols.IndexOf(groupOn), cols.IndexOf(groupOn), cols.IndexOf(totalOn), caption);
         public void Subtotal(AggregateEnum f, int level, int groupFrom, int groupTo, int totalOn, string caption)
@@ -947,7 +949,7 @@ namespace C1.Win.C1FlexGrid
             {
                 if (group.Count == 0) return;
                 var node = existing;
-                if (node == null) { node = new Row { isNode = true, level = level, grid = this }; if (below) result.Add(node); else result.Insert(result.Count - group.Count, node); }
+                if (node == null) { node = new Row { isNode = true, level = level, grid = this }; if (below) result.Add(node); else result.Insert(result.Count - group.Count, node); if (copyGroup) for (int c = groupFrom; c < groupTo; c++) node.data[cols[c]] = GetData(group[0].index, c); }
                 var vals = new List<double>(); int count = 0;
                 foreach (var g in group)
                 {
@@ -955,7 +957,7 @@ namespace C1.Win.C1FlexGrid
                     var v = GetData(g.index, totalOn); if (v == null || v is DBNull) continue; count++;
                     if (IsNumber(v)) vals.Add(Convert.ToDouble(v)); else if (double.TryParse(Convert.ToString(v).Replace(",", ""), out var d)) vals.Add(d);
                 }
-                int gc = groupFrom >= 0 ? Math.Min(groupFrom, groupTo) : Math.Max(cols.Fixed, Tree.Column);
+                int gc = groupFrom >= 0 ? (copyGroup ? groupTo : Math.Min(groupFrom, groupTo)) : Math.Max(cols.Fixed, Tree.Column);
                 var gv = groupFrom >= 0 ? GetDataDisplay(group[0].index, gc) : "";
                 var cap = caption == null ? (groupFrom >= 0 ? gv : "Grand Total") : caption.Contains("{0}") ? string.Format(caption, gv) : caption.Replace("%s", gv); // "%s" is the classic (VSFlexGrid) placeholder
                 if (gc >= 0 && gc < cols.Count) node.data[cols[gc]] = cap;

@@ -1,0 +1,60 @@
+Imports JMPUB
+Imports Xunit
+
+' 006_Sale automatic invoices (ribbon "فروش") and 005_Inv locations (ribbon "انبار"); codes 94xx are this file's own.
+Public Class InvSaleJobs4Tests
+    Private Shared Function Rows(ByVal Sql As String) As String()
+        Dim T As DataTable = Nothing
+        Ui.Run(Sub() T = SQLLib.SelectX(Sql))
+        Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
+    End Function
+
+    ' Automatic invoices (frmFactAuto): two approved requests of today are picked in the search dialog (one row each, with
+    ' its number, customer and total), issued, and each gets its sale invoice; a second issue of the same list is refused on its rows.
+    <Fact>
+    Public Sub AutomaticInvoicesAreIssuedForTheApprovedRequestsPicked()
+        Dim Y As String = Nothing
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Y = Pub1.curDate.Substring(0, 4)
+                   SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 In (9401, 9402))" &
+                                   " Delete From Fact Where DetailCode1 In (9401, 9402) Delete From Fact_ref Where idGRDB In (Select idGRDB From GRDBHeader Where DetailCode1 In (9401, 9402))" &
+                                   " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 In (9401, 9402)" &
+                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9401, N'مشتري اول')" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'مشتري دوم')" &
+                                   " Insert Into Good (GoodCode, GoodName, SaleFee) Values (N'Z9401', N'كالاي يك', 1000)" &
+                                   " Insert Into Good (GoodCode, GoodName, SaleFee) Values (N'Z9402', N'كالاي دو', 2000)")
+                   For Each K In {1, 2}
+                       Dim No = CInt(TestDb.Scalar("Select IsNull(Max(RDBaseNo), 0) + 1 From GRDBHeader Where TypeNo = 1801 And FinancYear = N'" & Y & "'"))
+                       SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode, CompFlag, UserCode) Values (1801, N'" & Y & "', " & No & ", " & Pub1.curDateN & ", N'" & Pub1.curDate & "', " & (9400 + K) & ", 1, 0, 1)" &
+                                       " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1801, N'" & Y & "', " & No & ", 1, N'Z9401', " & K & ")" &
+                                       " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1801, N'" & Y & "', " & No & ", 2, N'Z9402', 1)")
+                   Next
+               End Sub)
+        Dim Listed As String() = Nothing, Again As String() = Nothing
+        MainTests.FromRibbon("فروش", "صدور فاکتور",
+                             Sub(F)
+                                 Dim A = CType(F, Sale.frmFactAuto)
+                                 Dim G = A.flxGRDB
+                                 Dialogs.Answering(Of Sale.frmCustomBaseSearchNested)(Sub() A.cmdLoadData.PerformClick(),
+                                                                                     Sub(S)
+                                                                                         S.DetailCode1.Text = "" : S.CmdFilter.PerformClick()
+                                                                                         For I = 1 To S.fgList.Rows - 1
+                                                                                             S.fgList.set_TextMatrix(I, 1, CStr(S.fgList.get_IsSubtotal(I) AndAlso S.fgList.get_TextMatrix(I, 8).StartsWith("مشتري ")))
+                                                                                         Next
+                                                                                         S.cmdOk.PerformClick()
+                                                                                     End Sub)
+                                 Listed = Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.get_TextMatrix(I, 4) & " " & G.get_TextMatrix(I, 10)).ToArray
+                                 Assert.Equal({"صدور فاکتور انجام شد"}, Dialogs.Answering(Sub() A.cmdCalculate.PerformClick()).Select(Function(T) T.Trim))
+                                 Again = Dialogs.Answering(Sub()
+                                                               A.CmdRefresh.PerformClick()
+                                                               A.cmdCalculate.PerformClick()
+                                                           End Sub).ToArray
+                                 Assert.All(Enumerable.Range(1, G.Rows - 1), Sub(I) Assert.Contains("قبلا", G.get_TextMatrix(I, 8)))
+                             End Sub)
+        Assert.Equal({"مشتري اول 3000", "مشتري دوم 4000"}, Listed)
+        Assert.Equal({"9401 Z9401 1 1000", "9401 Z9402 1 2000", "9402 Z9401 2 1000", "9402 Z9402 1 2000"},
+                     Rows("Select f.DetailCode1, i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 12 And f.DetailCode1 In (9401, 9402) Order By f.DetailCode1, i.GoodCode"))
+    End Sub
+End Class
