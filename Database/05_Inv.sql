@@ -260,3 +260,39 @@ SELECT B.*, G.GoodName, G.CountUnit
 FROM G_GoodBatch B
 LEFT JOIN Good G ON G.GoodCode = B.GoodCode
 GO
+GO
+-- Stock of each good at each location (frmLocationUpdate): receipt lines (RDType 1) less delivery lines placed at the location, the date of the
+-- last line; a location that holds nothing is listed once with no year, good or stock.
+CREATE VIEW GoodStock_Lcn
+AS
+SELECT S.FinancYear, ISNULL(S.InvCode, L.InvCode) AS InvCode, S.GoodCode, G.GoodName, L.LcnID, L.LcnCode, L.LcnName, L.LcnHeight, L.LcnWidth, L.LcnLength,
+       CAST(NULL AS float) AS GHeight, CAST(NULL AS float) AS GWidth, CAST(NULL AS float) AS GLength, S.Stock, dbo.NtoD(S.LastDate) AS LastDate
+FROM I_Location L
+LEFT JOIN (SELECT D.FinancYear, D.InvCode, D.GoodCode, D.LcnID, SUM(CASE WHEN D.RDType = 1 THEN D.Amount ELSE -D.Amount END) AS Stock, MAX(H.RDDate) AS LastDate
+           FROM GoodRecDlv D JOIN GoodRecDlvH H ON H.idRD = D.idRD
+           WHERE D.LcnID IS NOT NULL
+           GROUP BY D.FinancYear, D.InvCode, D.GoodCode, D.LcnID) S ON S.LcnID = L.LcnID
+LEFT JOIN Good G ON G.GoodCode = S.GoodCode
+GO
+-- Receipt/delivery lines of year @FinancYear with their location (frmLocationUpdate): of one document (@RDType, @InvCode, @RDNo) or of the goods
+-- like @GoodCode in @InvCode; -1 takes every type, store or number; dates @FDate..@TDate (0 or less: open). StockLine is left for the screen's running stock.
+-- @BatchSel (the screen's per good / per batch choice) only changes which of the columns the screen shows.
+CREATE FUNCTION dbo.inv_fnRDGoodLocation (@FinancYear nvarchar(4), @RDType int, @BatchSel int, @InvCode int, @RDNo int, @GoodCode nvarchar(30), @FDate int, @TDate int)
+RETURNS TABLE
+AS
+RETURN (
+SELECT H.RDType, H.TypeNo, CASE WHEN H.RDType = 1 THEN N'رسيد' ELSE N'حواله' END AS RecDlvTypeDsc, H.StrDate AS strDate, D.InvCode, I.InvName, D.RDNo,
+       D.idRD AS IdRD, D.RD_UID, D.GoodCode, G.GoodName, D.BatchYear, D.BatchNo, L.LcnCode, D.LcnID, B.batchDsc, D.Amount, 0 AS StockLine,
+       B.Description AS batchDscDest, B.strExpireDate, G.GID AS Gid, GG.GName
+FROM GoodRecDlv D
+JOIN GoodRecDlvH H ON H.idRD = D.idRD
+LEFT JOIN Inventory I ON I.InvCode = D.InvCode
+LEFT JOIN Good G ON G.GoodCode = D.GoodCode
+LEFT JOIN GoodGroup GG ON GG.GID = G.GID
+LEFT JOIN I_Location L ON L.LcnID = D.LcnID
+LEFT JOIN G_GoodBatch B ON B.FinancYear = D.BatchYear AND B.GoodCode = D.GoodCode AND B.BatchNo = D.BatchNo
+WHERE D.FinancYear = @FinancYear AND (@RDType = -1 OR D.RDType = @RDType) AND (@InvCode = -1 OR D.InvCode = @InvCode)
+  AND (@RDNo = -1 OR D.RDNo = @RDNo) AND D.GoodCode LIKE @GoodCode
+  AND (ISNULL(@FDate, 0) <= 0 OR H.RDDate >= @FDate) AND (ISNULL(@TDate, 0) <= 0 OR H.RDDate <= @TDate)
+)
+GO

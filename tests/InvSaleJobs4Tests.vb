@@ -57,4 +57,42 @@ Public Class InvSaleJobs4Tests
         Assert.Equal({"9401 Z9401 1 1000", "9401 Z9402 1 2000", "9402 Z9401 2 1000", "9402 Z9402 1 2000"},
                      Rows("Select f.DetailCode1, i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 12 And f.DetailCode1 In (9401, 9402) Order By f.DetailCode1, i.GoodCode"))
     End Sub
+    ' Locations (frmLocationUpdate): a receipt's two lines are listed by its number, the store's locations beside them; a line placed by
+    ' double-click on a location and saved keeps it, and the location's stock shows the amount.
+    <Fact>
+    Public Sub ReceiptLinePlacedAtALocationIsSavedAndCountsInItsStock()
+        Dim Y As String = Nothing
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Y = Pub1.objYear.Financyear
+                   SQLLib.ExecuteX("Delete From GoodRecDlv Where GoodCode = N'Z9411' Delete From GoodRecDlvH Where RDType = 1 And InvCode = 1 And RDNo = 9411" &
+                                   " Delete From I_Location Where LcnCode In (N'L9411', N'L9412') Delete From Good Where GoodCode = N'Z9411'" &
+                                   " Insert Into Good (GoodCode, GoodName) Values (N'Z9411', N'كالاي مكان')" &
+                                   " Insert Into I_Location (LcnCode, LcnName, InvCode) Values (N'L9411', N'قفسه يك', 1)" &
+                                   " Insert Into I_Location (LcnCode, LcnName, InvCode) Values (N'L9412', N'قفسه دو', 1)" &
+                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9411, 1, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'" & Y & "', 1, 9411, 1, N'Z9411', 5 From GoodRecDlvH Where RDType = 1 And InvCode = 1 And RDNo = 9411" &
+                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'" & Y & "', 1, 9411, 2, N'Z9411', 3 From GoodRecDlvH Where RDType = 1 And InvCode = 1 And RDNo = 9411")
+               End Sub)
+        Dim Lines As String() = Nothing, Saved As List(Of String) = Nothing
+        MainTests.FromRibbon("انبار", "مدیریت مکان های کالا ...",
+                             Sub(F)
+                                 Dim L As Object = F
+                                 L._opnLoadType_1.Checked = True : L._opnRDType_0.Checked = True
+                                 L.txtInvCode.Text = "1" : CType(Members.Field(F, "_RadBatchSel"), DevExpress.XtraEditors.RadioGroup).SelectedIndex = 1
+                                 L.txtRDNo.Text = "9411"
+                                 Members.Invoke(L.txtRDNo, "OnValidating", New System.ComponentModel.CancelEventArgs)
+                                 Assert.Empty(Dialogs.Answering(Sub() L.cmdAction(2).PerformClick()))
+                                 Dim G = CType(Members.Field(F, "_flxGoodList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic), N = CType(Members.Field(F, "_flxLocationList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                 Lines = Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.get_TextMatrix(I, 8) & " " & G.get_TextMatrix(I, 16) & " " & G.get_TextMatrix(I, 17)).ToArray
+                                 G.Row = 1
+                                 N.Row = Enumerable.Range(1, N.Rows - 1).First(Function(I) Not N.get_IsSubtotal(I) AndAlso N.get_TextMatrix(I, 6) = "L9411")
+                                 Members.Invoke(N, "OnDoubleClick", EventArgs.Empty)
+                                 Saved = Dialogs.Answering(Sub() L.cmdAction(1).PerformClick())
+                             End Sub)
+        Assert.Equal({"Z9411 5 5", "Z9411 3 8"}, Lines)
+        Assert.Equal({"اصلاحات انجام شد."}, Saved)
+        Assert.Equal({"L9411 5", " 3"}, Rows("Select IsNull(L.LcnCode, N''), D.Amount From GoodRecDlv D Left Join I_Location L On L.LcnID = D.LcnID Where D.GoodCode = N'Z9411' Order By D.ItemRow"))
+        Assert.Equal({"Z9411 5"}, Rows("Select GoodCode, Stock From GoodStock_Lcn Where LcnCode = N'L9411'"))
+    End Sub
 End Class
