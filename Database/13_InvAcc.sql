@@ -1421,3 +1421,93 @@ AS
     WHERE EXISTS (SELECT 1 FROM inserted i JOIN deleted d ON d.RD_UID = i.RD_UID WHERE i.Amount <> d.Amount AND i.FinancYear = GoodStock.FinancYear
         AND i.InvCode = GoodStock.InvCode AND i.GoodCode = GoodStock.GoodCode AND ISNULL(i.BatchNo, 0) = GoodStock.BatchNo AND ISNULL(i.BatchYear, i.FinancYear) = GoodStock.BatchYear)
 GO
+-- 013 consignment and final purchases (frmModifyBuyType, frmRenewInvAccDocs, frmBatchUpdate). A purchase receipt of type 1107 brings
+-- consignment goods, one of type 1207 goods bought outright (frmModifyBuyType looks for a receipt of 1207 to turn final into consignment,
+-- of 1107 for consignment into final).
+-- Consignment state of a good's batch from the purchase receipts that brought it: 1 consignment, 2 final, 3 both, Null neither (frmBatchUpdate
+-- shows 3 and Null as final).
+CREATE FUNCTION dbo.INA_fnAmani (@GoodCode nvarchar(30), @BatchNo int, @BatchYear nvarchar(4))
+RETURNS int
+AS
+BEGIN
+    DECLARE @A int, @G int
+    SELECT @A = SUM(CASE WHEN h.TypeNo = 1107 THEN 1 ELSE 0 END), @G = SUM(CASE WHEN h.TypeNo = 1207 THEN 1 ELSE 0 END)
+    FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+    WHERE d.RDType = 1 AND h.TypeNo IN (1107, 1207) AND d.GoodCode = @GoodCode AND d.BatchNo = @BatchNo AND d.BatchYear = @BatchYear
+    IF @A > 0 AND @G > 0 RETURN 3
+    IF @A > 0 RETURN 1
+    IF @G > 0 RETURN 2
+    RETURN NULL
+END
+GO
+-- Turns supplier @DetailCode's purchase receipts dated @FDate..@TDate from final (1207) into consignment (1107) (@DirMode 1) or back (2),
+-- only receipt @RDNo, or only those holding batch @BatchNo/@BatchYear of @GoodCode, where given; their issued vouchers are issued again.
+-- @OnlyUpdateDateRange 0: the vouchers of the range's deliveries of the batches they brought are issued again too. @UpdateManualDoc: manual
+-- vouchers are tied to no receipt in this database, so there is none to correct. Refuses a direction whose receipt type is not defined.
+CREATE PROCEDURE Inv_ChangeAmaniToGhatiProcess @FDate int, @TDate int, @DetailCode int, @DirMode smallint, @OnlyUpdateDateRange smallint = 1,
+    @UpdateManualDoc smallint = 0, @RDNo int = NULL, @GoodCode nvarchar(30) = NULL, @BatchNo int = NULL, @BatchYear nvarchar(4) = NULL
+AS
+BEGIN
+    DECLARE @From smallint, @To smallint, @idRD int, @R int
+    SET @From = CASE WHEN @DirMode = 1 THEN 1207 ELSE 1107 END
+    SET @To = CASE WHEN @DirMode = 1 THEN 1107 ELSE 1207 END
+    IF NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = @To)
+    BEGIN
+        RAISERROR (N'نوع رسيد خريد امانی/قطعی تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #RD (idRD int)
+    INSERT INTO #RD (idRD) SELECT h.idRD FROM GoodRecDlvH h
+    WHERE h.RDType = 1 AND h.TypeNo = @From AND h.DetailCode = @DetailCode AND h.RDDate BETWEEN @FDate AND @TDate AND (@RDNo IS NULL OR h.RDNo = @RDNo)
+        AND (@GoodCode IS NULL OR EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD AND d.GoodCode = @GoodCode AND d.BatchNo = @BatchNo AND d.BatchYear = @BatchYear))
+    UPDATE GoodRecDlvH SET TypeNo = @To WHERE idRD IN (SELECT idRD FROM #RD)
+    IF @OnlyUpdateDateRange = 0
+        INSERT INTO #RD (idRD) SELECT DISTINCT d.idRD FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+        WHERE d.RDType = 2 AND h.RDDate BETWEEN @FDate AND @TDate AND EXISTS (SELECT 1 FROM GoodRecDlv r JOIN #RD x ON x.idRD = r.idRD
+            WHERE r.GoodCode = d.GoodCode AND r.BatchNo = d.BatchNo AND r.BatchYear = d.BatchYear)
+    SELECT @idRD = MIN(idRD) FROM #RD
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        EXEC @R = INA_RenewInvDocuments @idRD
+        IF @R < 0 RETURN -1
+        SELECT @idRD = MIN(idRD) FROM #RD WHERE idRD > @idRD
+    END
+    RETURN 0
+END
+GO
+-- Issues again each warehouse voucher of the receipts/deliveries dated @FromDate..@ToDate (frmRenewInvAccDocs), its stock side posted to
+-- @GatiAstCode for goods bought outright and to @AmaniAstCode for consignment batches (INA_fnAmani 1); refuses accounts not defined.
+CREATE PROCEDURE INA_RenewAllInvDocuments @FromDate int, @ToDate int, @GatiAstCode int, @AmaniAstCode int
+AS
+BEGIN
+    DECLARE @idRD int, @R int, @idAutoDoc int, @Temp int, @FinancYear nvarchar(4), @Desc nvarchar(500)
+    IF (SELECT COUNT(*) FROM A_AstAccIdent WHERE AstAccCode IN (@GatiAstCode, @AmaniAstCode)) < CASE WHEN @GatiAstCode = @AmaniAstCode THEN 1 ELSE 2 END
+    BEGIN
+        RAISERROR (N'معين موجودي كالا تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #RD (idRD int)
+    INSERT INTO #RD (idRD) SELECT idRD FROM GoodRecDlvH WHERE idEstDoc IS NOT NULL AND RDDate BETWEEN @FromDate AND @ToDate
+    SELECT @idRD = MIN(idRD) FROM #RD
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        EXEC @R = INA_RenewInvDocuments @idRD
+        IF @R < 0 RETURN -1
+        SELECT @idAutoDoc = idEstDoc FROM GoodRecDlvH WHERE idRD = @idRD
+        SELECT @Temp = TempDocNo, @FinancYear = FinancYear FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+        SELECT @Desc = DocDesc FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+        DELETE FROM A_AccDocItems WHERE idAutoDoc = @idAutoDoc AND ((RDType = 1 AND DebtPrice <> 0) OR (RDType = 2 AND CredPrice <> 0))
+        INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
+        SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, d.Ast, i.DetailCode, @Desc + N' - ' + c.CatName,
+            CASE WHEN d.RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, CASE WHEN d.RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, d.InvCode, d.RDType, d.RDNo
+        FROM (SELECT r.GoodCode, r.Price, r.InvCode, r.RDType, r.RDNo,
+                CASE WHEN dbo.INA_fnAmani(r.GoodCode, r.BatchNo, r.BatchYear) = 1 THEN @AmaniAstCode ELSE @GatiAstCode END AS Ast
+            FROM GoodRecDlv r WHERE r.idRD = @idRD) d
+        JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode JOIN Inventory i ON i.InvCode = d.InvCode
+        LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.Ast
+        GROUP BY d.Ast, a.TotalAccCode, i.DetailCode, c.CatName, d.InvCode, d.RDType, d.RDNo
+        SELECT @idRD = MIN(idRD) FROM #RD WHERE idRD > @idRD
+    END
+    RETURN 0
+END
+GO

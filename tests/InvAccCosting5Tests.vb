@@ -1,0 +1,61 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' Costing tail of inventory accounting (013_InvAcc) from frmMain's ribbon: consignment and final purchases.
+Public Class InvAccCosting5Tests
+    ' Receipts/deliveries and vouchers of category Cat (InvAccCostingTests.Seed), with receipt FirstNo a purchase (type 1207: final) from
+    ' supplier Cat whose first good comes as batch 1; the delivery FirstNo + 1 sends 4 of that batch; both get their vouchers.
+    Private Shared Sub Purchase(ByVal Cat As Integer, ByVal FirstNo As Integer)
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(Cat, FirstNo)
+                   SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (1107, 1207) Delete From A_DetailAccIdent Where DetailAccCode = " & Cat &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 1107, N'رسيد خريد امانی', 1)" &
+                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 1207, N'رسيد خريد قطعی', 1)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (" & Cat & ", N'تامين كننده آزمون', 1)" &
+                                   " Update GoodRecDlvH Set TypeNo = 1207, DetailCode = " & Cat & " Where RDType = 1 And RDNo = " & FirstNo &
+                                   " Update GoodRecDlv Set BatchNo = 1, BatchYear = N'1405' Where RDNo In (" & FirstNo & ", " & FirstNo + 1 & ") And GoodCode = N'" & Cat & "-1'" &
+                                   " Declare @I int Select @I = idRD From GoodRecDlvH Where RDType = 1 And RDNo = " & FirstNo & " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, @I" &
+                                   " Select @I = idRD From GoodRecDlvH Where RDType = 2 And RDNo = " & FirstNo + 1 & " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, @I")
+               End Sub)
+    End Sub
+
+    ' The lines of the vouchers of receipts/deliveries No..No + 1: type, account, debit/credit.
+    Private Shared Function Vouchers(ByVal No As Integer) As String
+        Return String.Join(" ", SQLLib.SelectX("Select H.RDType, H.TypeNo, I.AstAccCode, I.DebtPrice, I.CredPrice From GoodRecDlvH H Join A_AccDocItems I On I.idAutoDoc = H.idEstDoc" &
+                                               " Where H.RDNo In (" & No & ", " & No + 1 & ") Order By H.RDType, I.AstAccCode, I.DebtPrice").Rows.Cast(Of DataRow).
+                                               Select(Function(R) R(0) & "/" & R(1) & ":" & R(2) & "=" & CDec(R(3)) & "/" & CDec(R(4))))
+    End Function
+
+    ' Supplier 9751's final purchase (1000 of batch 1 of 9751-1, 200 of 9751-2) is turned into consignment over Azar (refused first without
+    ' the supplier): the receipt is of type 1107, batch 1 consignment, its voucher issued again. Its vouchers renewed with consignment stock
+    ' 11102 and final stock 11101 post batch 1's 1000 in and its 400 out to 11102, the 200 without batch to 11101.
+    <Fact>
+    Public Sub FinalPurchaseTurnedConsignmentIsPostedToTheConsignmentStock()
+        Purchase(9751, 97511)
+        Try
+            InvAccCostingTests.FromRibbon(Of frmModifyBuyType)("اصلاح فرآیند خریدو ثبت های مرتبط  با خرید (تبدیل امانی به قطعی  و برعکس)",
+                       Sub(F)
+                           F.CmbType.SelectedIndex = 0
+                           F.mseFromDate.Text = "1405/09/01"
+                           F.mseToDate.Text = "1405/09/30"
+                           Assert.Equal({"تامین کننده مشخص گردد."}, InvAccCostingTests.SayingYes(Sub() F.cmdOk.PerformClick()).ToArray())
+                           F.DetailAccCode.Text = "9751"
+                           Assert.Contains(InvAccCostingTests.SayingYes(Sub() F.cmdOk.PerformClick()), Function(S) S.StartsWith("اتمام عمليات انتقال و تبدیل"))
+                       End Sub)
+            Assert.Equal("1107/1", String.Join("/", SQLLib.SelectX("Select H.TypeNo, dbo.INA_fnAmani(D.GoodCode, D.BatchNo, D.BatchYear) From GoodRecDlvH H Join GoodRecDlv D On D.idRD = H.idRD Where H.RDType = 1 And H.RDNo = 97511 And D.GoodCode = N'9751-1'").Rows(0).ItemArray))
+            Assert.Equal("1/1107:11101=1200/0 1/1107:11301=0/1200 2/201:11101=0/400 2/201:11301=400/0", Vouchers(97511))
+            InvAccCostingTests.FromRibbon(Of frmRenewInvAccDocs)("ثبت مجدد اسناد انبار تفکیک صحیح امانی و قطعی",
+                       Sub(F)
+                           F.BaseDate1.Text = "1405/09/10"
+                           F.BaseDate2.Text = "1405/09/11"
+                           F.TxtAstAccCodeGati.Text = "11101"
+                           F.TxtAstAccCodeAmani.Text = "11102"
+                           Assert.Contains("اتمام عملیات", InvAccCostingTests.SayingYes(Sub() F.cmdOk.PerformClick()))
+                       End Sub)
+            Assert.Equal("1/1107:11101=200/0 1/1107:11102=1000/0 1/1107:11301=0/1200 2/201:11102=0/400 2/201:11301=400/0", Vouchers(97511))
+        Finally
+            InvAccCostingTests.Unissued(97511)
+        End Try
+    End Sub
+End Class
