@@ -1511,3 +1511,19 @@ BEGIN
     RETURN 0
 END
 GO
+-- Lines of receipts/deliveries of @FinancYear whose batches frmBatchUpdate corrects: of type @RDType (1, 2; -1 both), warehouse @InvCode
+-- (-1 each), number @RDNo (-1 each), goods like @GoodCode, dated @FDate..@TDate where they are dates; RDType is the label the screen
+-- reads ("رسيد" a receipt, "حواله" a delivery), StockLine its running stock (the screen sums it). @BatchSel is the screen's choice of
+-- batches listed beside the lines, which the lines do not depend on; batchDscDest is the description of a batch they are moved to (none yet).
+CREATE FUNCTION dbo.inv_fnRDGoodBatch (@FinancYear nvarchar(4), @RDType smallint, @BatchSel smallint, @InvCode int, @RDNo int, @GoodCode nvarchar(30),
+    @FDate int, @TDate int)
+RETURNS TABLE
+AS
+RETURN
+SELECT CASE WHEN v.RDType = 1 THEN N'رسيد' ELSE N'حواله' END AS RDType, v.TypeNo, v.RecDlvTypeDsc, v.StrDate AS strDate, v.InvCode, i.InvName,
+    v.RDNo, v.idRD AS IdRD, v.RD_UID, v.GoodCode, v.GoodName, v.BatchYear, v.BatchNo, b.batchDsc, v.Amount, 0 AS StockLine, CAST(NULL AS nvarchar(100)) AS batchDscDest
+FROM GoodRecDlvV v JOIN Inventory i ON i.InvCode = v.InvCode
+LEFT JOIN G_GoodBatch b ON b.FinancYear = v.BatchYear AND b.GoodCode = v.GoodCode AND b.BatchNo = v.BatchNo
+WHERE v.FinancYear = @FinancYear AND (@RDType = -1 OR v.RDType = @RDType) AND (@InvCode = -1 OR v.InvCode = @InvCode) AND (@RDNo = -1 OR v.RDNo = @RDNo)
+    AND v.GoodCode LIKE @GoodCode AND (@FDate < 0 OR v.RDDate >= @FDate) AND (@TDate < 0 OR v.RDDate <= @TDate)
+GO

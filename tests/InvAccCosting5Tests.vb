@@ -58,4 +58,39 @@ Public Class InvAccCosting5Tests
             InvAccCostingTests.Unissued(97511)
         End Try
     End Sub
+    ' Receipt 97521 (final purchase, 10 of 9752-1 in batch 1 of 1405, its voucher issued) is loaded by its number (the load is
+    ' disabled until it is typed): the line shows its batch as final; batch 2 typed over it is saved and the voucher issued again.
+    <Fact>
+    Public Sub BatchOfAReceiptLineIsCorrected()
+        Purchase(9752, 97521)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'9752-1' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo) Values (N'1405', N'9752-1', 1)" &
+                                     " Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo) Values (N'1405', N'9752-1', 2)"))
+        Dim Doc As Func(Of Object) = Function() TestDb.Scalar("Select idEstDoc From GoodRecDlvH Where RDType = 1 And RDNo = 97521")
+        Dim OldDoc As Object = Nothing
+        Ui.Run(Sub() OldDoc = Doc())
+        Try
+            InvAccCostingTests.FromRibbon(Of frmBatchUpdate)("اصلاح سري ساخت ...",
+                       Sub(F)
+                           F._opnLoadType_1.Checked = True
+                           F.txtInvCode.Text = "1"
+                           F.RadBatchSel.SelectedIndex = 1
+                           Assert.False(F._cmdAction_2.Enabled)
+                           F.txtRDNo.Text = "97521"
+                           Assert.Empty(InvAccCostingTests.SayingYes(Sub() F._cmdAction_2.PerformClick()))
+                           Dim G = F.flxGoodList
+                           Dim R As Integer = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.TextMatrix(I, 7) = "9752-1")
+                           Assert.Empty(InvAccCostingTests.SayingYes(Sub() G.Row = R))
+                           Assert.Equal({"1", "1405", "قطعی", "10"}, {G.TextMatrix(R, 8), G.TextMatrix(R, 9), G.TextMatrix(R, 12), G.TextMatrix(R, 11)})
+                           Assert.Empty(InvAccCostingTests.SayingYes(Sub()
+                                                                         G.Select(R, 8) : G.StartEditing(R, 8) : G.EditText = "2" : G.FinishEditing()
+                                                                     End Sub))
+                           Assert.Contains("اصلاحات انجام شد.", InvAccCostingTests.SayingYes(Sub() F._cmdAction_1.PerformClick()))
+                       End Sub)
+            Assert.Equal("2/1405", String.Join("/", SQLLib.SelectX("Select BatchNo, BatchYear From GoodRecDlv Where RDType = 1 And RDNo = 97521 And GoodCode = N'9752-1'").Rows(0).ItemArray))
+            Assert.NotEqual(OldDoc, Doc())
+            Assert.NotNull(Doc())
+        Finally
+            InvAccCostingTests.Unissued(97521)
+        End Try
+    End Sub
 End Class
