@@ -1527,3 +1527,55 @@ LEFT JOIN G_GoodBatch b ON b.FinancYear = v.BatchYear AND b.GoodCode = v.GoodCod
 WHERE v.FinancYear = @FinancYear AND (@RDType = -1 OR v.RDType = @RDType) AND (@InvCode = -1 OR v.InvCode = @InvCode) AND (@RDNo = -1 OR v.RDNo = @RDNo)
     AND v.GoodCode LIKE @GoodCode AND (@FDate < 0 OR v.RDDate >= @FDate) AND (@TDate < 0 OR v.RDDate <= @TDate)
 GO
+-- 013 supplier repayment (frmTamin): a month's repayment of consignment supplier group GId (under 416), one row a good, as the screen saves
+-- it; TempDocNo: its voucher (the screen's voucher buttons check rights only, so nothing issues one here).
+CREATE TABLE B_BuzPardakht (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    GId int NOT NULL, FinancYear nvarchar(4) NOT NULL, Month int NOT NULL, GoodCode nvarchar(30) NOT NULL,
+    SaleAmount float NULL, JAmount float NULL, AwardStatus nvarchar(20) NULL, BuyFee float NULL, SaleFee float NULL, SalePrice float NULL,
+    TakhEzaAmount float NULL, PriceTakhType nvarchar(20) NULL, TakhPrice float NULL, MoshPer float NULL, PriceMoshType nvarchar(20) NULL,
+    MoshPrice float NULL, GhabelPrice float NULL, CreditDays float NULL, CreditDaysSale float NULL, BarzPrice float NULL, JPrice float NULL,
+    EstemhalPrice float NULL, SaleAmountNo float NULL, SalePriceNo float NULL, JAmountNo float NULL, JPriceNo float NULL, TaxPrice float NULL,
+    BuyStatusName nvarchar(20) NULL, FromDate nvarchar(10) NULL, ToDate nvarchar(10) NULL, TempDocNo int NULL
+)
+GO
+-- Its archive, which the screen's archive button reads (nothing in the code writes it).
+CREATE TABLE z_Arch_B_BuzPardakht (
+    Id int NOT NULL, GId int NOT NULL, FinancYear nvarchar(4) NOT NULL, Month int NOT NULL, GoodCode nvarchar(30) NOT NULL,
+    SaleAmount float NULL, JAmount float NULL, AwardStatus nvarchar(20) NULL, BuyFee float NULL, SaleFee float NULL, SalePrice float NULL,
+    TakhEzaAmount float NULL, PriceTakhType nvarchar(20) NULL, TakhPrice float NULL, MoshPer float NULL, PriceMoshType nvarchar(20) NULL,
+    MoshPrice float NULL, GhabelPrice float NULL, CreditDays float NULL, CreditDaysSale float NULL, BarzPrice float NULL, JPrice float NULL,
+    EstemhalPrice float NULL, SaleAmountNo float NULL, SalePriceNo float NULL, JAmountNo float NULL, JPriceNo float NULL, TaxPrice float NULL,
+    BuyStatusName nvarchar(20) NULL, FromDate nvarchar(10) NULL, ToDate nvarchar(10) NULL, TempDocNo int NULL
+)
+GO
+-- The repayment draft of supplier group @GId for @FromDate..@ToDate (frmTamin): per good of the group delivered in the range, the amount
+-- delivered (SaleAmountNo; SaleAmount the same), its last receipt fee up to @ToDate (BuyFee) and its sale fee, the price at the fee of
+-- @FeeType (1 buying, 2 sale), its value added tax and levy (TaxPer of the year, A_MaliatArzeshAfzode) and the whole payable, as the screen
+-- computes them again on an edit; BuyStatusName: consignment when that receipt is of type 1107, else final; @Award (1 has, 2 has not) is
+-- AwardStatus. The code says nothing of how award amounts (JAmount), discounts (TakhEzaAmount, MoshPer) or credit days are found: they
+-- come as 0, for the user to type.
+CREATE PROCEDURE Sansp102316 @FinancYear nvarchar(4), @FromDate int, @ToDate int, @Month int, @GId int, @FeeType smallint = 1, @Award smallint = 1
+AS
+BEGIN
+    DECLARE @TaxPer float
+    SELECT @TaxPer = (ISNULL(MaliatPer, 0) + ISNULL(AvarezPer, 0)) / 100.0 FROM A_MaliatArzeshAfzode WHERE FinancYear = @FinancYear
+    SET @TaxPer = ISNULL(@TaxPer, 0)
+    SELECT S.GoodCode, S.GoodName, S.GName, S.CountUnit, S.Amount AS SaleAmount, 0 AS JAmount, CASE WHEN @Award = 1 THEN N'دارد' ELSE N'ندارد' END AS AwardStatus,
+        S.BuyFee, S.SaleFee, ROUND(S.Amount * S.Fee, 0) AS SalePrice, 0 AS TakhEzaAmount, S.FeeName AS PriceTakhType, 0 AS TakhPrice, 0 AS MoshPer,
+        S.FeeName AS PriceMoshType, 0 AS MoshPrice, ROUND(S.Amount * S.Fee, 0) + ROUND(ROUND(S.Amount * S.Fee, 0) * @TaxPer, 0) AS GhabelPrice,
+        0 AS CreditDays, 0 AS CreditDaysSale, ROUND(S.Amount * S.Fee, 0) AS BarzPrice, 0 AS JPrice, 0 AS EstemhalPrice, S.Amount AS SaleAmountNo,
+        ROUND(S.Amount * S.Fee, 0) AS SalePriceNo, 0 AS JAmountNo, 0 AS JPriceNo, ROUND(ROUND(S.Amount * S.Fee, 0) * @TaxPer, 0) AS TaxPrice, @TaxPer AS TaxPer,
+        CASE WHEN S.BuyType = 1107 THEN N'امانی' ELSE N'قطعی' END AS BuyStatusName, dbo.NtoD(@FromDate) AS FromDate, dbo.NtoD(@ToDate) AS ToDate
+    FROM (SELECT T.*, CASE WHEN @FeeType = 2 THEN T.SaleFee ELSE T.BuyFee END AS Fee, CASE WHEN @FeeType = 2 THEN N'فی فروش' ELSE N'فی خرید' END AS FeeName
+        FROM (SELECT V.GoodCode, G.GoodName, G.GName, G.CountUnit, SUM(V.Amount) AS Amount, ISNULL(MAX(G0.SaleFee), 0) AS SaleFee,
+                ISNULL((SELECT TOP 1 R.Fee FROM GoodRecDlvV R WHERE R.RDType = 1 AND R.FinancYear = @FinancYear AND R.GoodCode = V.GoodCode
+                    AND R.RDDate <= @ToDate AND R.Fee IS NOT NULL ORDER BY R.RDDate DESC, R.RD_UID DESC), 0) AS BuyFee,
+                (SELECT TOP 1 R.TypeNo FROM GoodRecDlvV R WHERE R.RDType = 1 AND R.FinancYear = @FinancYear AND R.GoodCode = V.GoodCode
+                    AND R.RDDate <= @ToDate ORDER BY R.RDDate DESC, R.RD_UID DESC) AS BuyType
+            FROM GoodRecDlvV V JOIN GoodV G ON G.GoodCode = V.GoodCode JOIN Good G0 ON G0.GoodCode = V.GoodCode
+            WHERE V.RDType = 2 AND V.FinancYear = @FinancYear AND V.RDDate BETWEEN @FromDate AND @ToDate AND G.GID = @GId
+            GROUP BY V.GoodCode, G.GoodName, G.GName, G.CountUnit) T) S
+    ORDER BY S.GoodCode
+END
+GO

@@ -93,4 +93,36 @@ Public Class InvAccCosting5Tests
             InvAccCostingTests.Unissued(97521)
         End Try
     End Sub
+    ' Consignment supplier 9753 (a group under 416) had 4 of 9753-1 delivered in Azar, last received at 100: saving without the fee type is refused;
+    ' the month's draft at the buying fee without award is 400, with 10% tax and levy 40, payable 440, and is saved for the month.
+    <Fact>
+    Public Sub SupplierRepaymentOfTheMonthIsDraftedAndSaved()
+        Dim GId As Integer
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9753, 97531)
+                   SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9753 Delete From GoodGroup Where Capacity = 9753" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9753, N'تامين كننده بازپرداخت', 1)" &
+                                   " Insert Into GoodGroup (GName, PGId, Capacity) Values (N'تامين كننده بازپرداخت', 416, 9753)")
+                   GId = CInt(TestDb.Scalar("Select GID From GoodGroup Where Capacity = 9753"))
+                   SQLLib.ExecuteX("Update Good Set GID = " & GId & " Where CatCode = 9753")
+               End Sub)
+        Try
+            InvAccCostingTests.FromRibbon(Of frmTamin)("بازپرداخت مبلغ تامین کنندگان",
+                       Sub(F)
+                           Assert.Equal({".نوع قیمت را وارد كنيد"}, InvAccCostingTests.SayingYes(Sub() F.cmdSave.PerformClick()).ToArray())
+                           F.CmbCompany.SelectedIndex = CType(F.CmbCompany.DataSource, DataTable).Rows.IndexOf(CType(F.CmbCompany.DataSource, DataTable).Select("GId = " & GId)(0))
+                           F.Controls.Find("CMbMonth", True).OfType(Of ComboBox).Single.SelectedIndex = 8
+                           F.Controls.Find("CmbFeeType", True).OfType(Of ComboBox).Single.SelectedIndex = 0
+                           F.Controls.Find("CmbAward", True).OfType(Of ComboBox).Single.SelectedIndex = 1
+                           Assert.Equal({"1405/09/01", "1405/09/30"}, {F.TxtFdate.Text, F.TxtTdate.Text})
+                           Assert.Empty(InvAccCostingTests.SayingYes(Sub() F.CmdRet.PerformClick()))
+                           Assert.Equal(1, F.GV.RowCount)
+                           Assert.Equal({"9753-1", "4", "100", "400", "40", "440", "قطعی"}, {"GoodCode", "SaleAmount", "BuyFee", "SalePrice", "TaxPrice", "GhabelPrice", "BuyStatusName"}.Select(Function(C) CStr(F.GV.GetRowCellValue(0, C))).ToArray())
+                           Assert.Contains(".ثبت انجام شد", InvAccCostingTests.SayingYes(Sub() F.cmdSave.PerformClick()))
+                       End Sub)
+            Assert.Equal("9753-1/4/440/1405/09/01", String.Join("/", SQLLib.SelectX("Select GoodCode, SaleAmount, GhabelPrice, FromDate From B_BuzPardakht Where FinancYear = N'1405' And Month = 9 And GId = " & GId).Rows(0).ItemArray))
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From B_BuzPardakht Where GId = " & GId & " Delete From GoodGroup Where GID = " & GId & " Delete From A_DetailAccIdent Where DetailAccCode = 9753"))
+        End Try
+    End Sub
 End Class
