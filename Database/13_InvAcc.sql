@@ -1579,3 +1579,14 @@ BEGIN
     ORDER BY S.GoodCode
 END
 GO
+-- 013 invoice vouchers (frmUpdateFactDocument; report 307 filters it): the lines of the voucher each invoice is posted to (Fact.TempDocNo of its
+-- year) with their loaded account and description kept beside them. No code of the suite sets Fact.TempDocNo, so it lists what is posted there.
+CREATE VIEW Ina_vuDocItemsBasedFact
+AS
+SELECT I.TempDocNo, I.AstAccCode, I.DetailAccCode, I.ArticleDesc, I.DebtPrice, I.CredPrice, F.TypeNo, F.FactNo, F.TGCode, I.idRow AS IdRow, D.AlDocNo,
+    I.AstAccCode AS OldAstAccCode, I.ArticleDesc AS OldArticleDesc, I.FinancYear
+FROM Fact F
+JOIN A_AccDocItems I ON I.FinancYear = F.FinancYear AND I.TempDocNo = F.TempDocNo
+JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+WHERE ISNULL(F.TempDocNo, 0) <> 0
+GO

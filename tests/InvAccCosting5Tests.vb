@@ -125,4 +125,13 @@ Public Class InvAccCosting5Tests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From B_BuzPardakht Where GId = " & GId & " Delete From GoodGroup Where GID = " & GId & " Delete From A_DetailAccIdent Where DetailAccCode = 9753"))
         End Try
     End Sub
+    ' The invoice vouchers' lines load without an error; nothing in the suite posts an invoice to a voucher (Fact.TempDocNo), so none is listed.
+    <Fact>
+    Public Sub InvoiceVoucherLinesLoad()
+        InvAccCostingTests.FromRibbon(Of frmUpdateFactDocument)("اصلاح اسناد صورتحساب ...",
+                   Sub(F)
+                       Assert.Empty(InvAccCostingTests.SayingYes(Sub() F.cmdAction(1).PerformClick()))
+                       Assert.Equal(1, F.flxDocumentListFact.Rows)
+                   End Sub)
+    End Sub
 End Class
