@@ -1421,3 +1421,172 @@ AS
     WHERE EXISTS (SELECT 1 FROM inserted i JOIN deleted d ON d.RD_UID = i.RD_UID WHERE i.Amount <> d.Amount AND i.FinancYear = GoodStock.FinancYear
         AND i.InvCode = GoodStock.InvCode AND i.GoodCode = GoodStock.GoodCode AND ISNULL(i.BatchNo, 0) = GoodStock.BatchNo AND ISNULL(i.BatchYear, i.FinancYear) = GoodStock.BatchYear)
 GO
+-- 013 consignment and final purchases (frmModifyBuyType, frmRenewInvAccDocs, frmBatchUpdate). A purchase receipt of type 1107 brings
+-- consignment goods, one of type 1207 goods bought outright (frmModifyBuyType looks for a receipt of 1207 to turn final into consignment,
+-- of 1107 for consignment into final).
+-- Consignment state of a good's batch from the purchase receipts that brought it: 1 consignment, 2 final, 3 both, Null neither (frmBatchUpdate
+-- shows 3 and Null as final).
+CREATE FUNCTION dbo.INA_fnAmani (@GoodCode nvarchar(30), @BatchNo int, @BatchYear nvarchar(4))
+RETURNS int
+AS
+BEGIN
+    DECLARE @A int, @G int
+    SELECT @A = SUM(CASE WHEN h.TypeNo = 1107 THEN 1 ELSE 0 END), @G = SUM(CASE WHEN h.TypeNo = 1207 THEN 1 ELSE 0 END)
+    FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+    WHERE d.RDType = 1 AND h.TypeNo IN (1107, 1207) AND d.GoodCode = @GoodCode AND d.BatchNo = @BatchNo AND d.BatchYear = @BatchYear
+    IF @A > 0 AND @G > 0 RETURN 3
+    IF @A > 0 RETURN 1
+    IF @G > 0 RETURN 2
+    RETURN NULL
+END
+GO
+-- Turns supplier @DetailCode's purchase receipts dated @FDate..@TDate from final (1207) into consignment (1107) (@DirMode 1) or back (2),
+-- only receipt @RDNo, or only those holding batch @BatchNo/@BatchYear of @GoodCode, where given; their issued vouchers are issued again.
+-- @OnlyUpdateDateRange 0: the vouchers of the range's deliveries of the batches they brought are issued again too. @UpdateManualDoc: manual
+-- vouchers are tied to no receipt in this database, so there is none to correct. Refuses a direction whose receipt type is not defined.
+CREATE PROCEDURE Inv_ChangeAmaniToGhatiProcess @FDate int, @TDate int, @DetailCode int, @DirMode smallint, @OnlyUpdateDateRange smallint = 1,
+    @UpdateManualDoc smallint = 0, @RDNo int = NULL, @GoodCode nvarchar(30) = NULL, @BatchNo int = NULL, @BatchYear nvarchar(4) = NULL
+AS
+BEGIN
+    DECLARE @From smallint, @To smallint, @idRD int, @R int
+    SET @From = CASE WHEN @DirMode = 1 THEN 1207 ELSE 1107 END
+    SET @To = CASE WHEN @DirMode = 1 THEN 1107 ELSE 1207 END
+    IF NOT EXISTS (SELECT 1 FROM GoodRDType WHERE RDType = 1 AND RecDlvType = @To)
+    BEGIN
+        RAISERROR (N'نوع رسيد خريد امانی/قطعی تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #RD (idRD int)
+    INSERT INTO #RD (idRD) SELECT h.idRD FROM GoodRecDlvH h
+    WHERE h.RDType = 1 AND h.TypeNo = @From AND h.DetailCode = @DetailCode AND h.RDDate BETWEEN @FDate AND @TDate AND (@RDNo IS NULL OR h.RDNo = @RDNo)
+        AND (@GoodCode IS NULL OR EXISTS (SELECT 1 FROM GoodRecDlv d WHERE d.idRD = h.idRD AND d.GoodCode = @GoodCode AND d.BatchNo = @BatchNo AND d.BatchYear = @BatchYear))
+    UPDATE GoodRecDlvH SET TypeNo = @To WHERE idRD IN (SELECT idRD FROM #RD)
+    IF @OnlyUpdateDateRange = 0
+        INSERT INTO #RD (idRD) SELECT DISTINCT d.idRD FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
+        WHERE d.RDType = 2 AND h.RDDate BETWEEN @FDate AND @TDate AND EXISTS (SELECT 1 FROM GoodRecDlv r JOIN #RD x ON x.idRD = r.idRD
+            WHERE r.GoodCode = d.GoodCode AND r.BatchNo = d.BatchNo AND r.BatchYear = d.BatchYear)
+    SELECT @idRD = MIN(idRD) FROM #RD
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        EXEC @R = INA_RenewInvDocuments @idRD
+        IF @R < 0 RETURN -1
+        SELECT @idRD = MIN(idRD) FROM #RD WHERE idRD > @idRD
+    END
+    RETURN 0
+END
+GO
+-- Issues again each warehouse voucher of the receipts/deliveries dated @FromDate..@ToDate (frmRenewInvAccDocs), its stock side posted to
+-- @GatiAstCode for goods bought outright and to @AmaniAstCode for consignment batches (INA_fnAmani 1); refuses accounts not defined.
+CREATE PROCEDURE INA_RenewAllInvDocuments @FromDate int, @ToDate int, @GatiAstCode int, @AmaniAstCode int
+AS
+BEGIN
+    DECLARE @idRD int, @R int, @idAutoDoc int, @Temp int, @FinancYear nvarchar(4), @Desc nvarchar(500)
+    IF (SELECT COUNT(*) FROM A_AstAccIdent WHERE AstAccCode IN (@GatiAstCode, @AmaniAstCode)) < CASE WHEN @GatiAstCode = @AmaniAstCode THEN 1 ELSE 2 END
+    BEGIN
+        RAISERROR (N'معين موجودي كالا تعريف نشده است', 16, 1)
+        RETURN -1
+    END
+    CREATE TABLE #RD (idRD int)
+    INSERT INTO #RD (idRD) SELECT idRD FROM GoodRecDlvH WHERE idEstDoc IS NOT NULL AND RDDate BETWEEN @FromDate AND @ToDate
+    SELECT @idRD = MIN(idRD) FROM #RD
+    WHILE @idRD IS NOT NULL
+    BEGIN
+        EXEC @R = INA_RenewInvDocuments @idRD
+        IF @R < 0 RETURN -1
+        SELECT @idAutoDoc = idEstDoc FROM GoodRecDlvH WHERE idRD = @idRD
+        SELECT @Temp = TempDocNo, @FinancYear = FinancYear FROM A_AccAutoDocId WHERE idAutoDoc = @idAutoDoc
+        SELECT @Desc = DocDesc FROM A_AccDocuments WHERE FinancYear = @FinancYear AND TempDocNo = @Temp
+        DELETE FROM A_AccDocItems WHERE idAutoDoc = @idAutoDoc AND ((RDType = 1 AND DebtPrice <> 0) OR (RDType = 2 AND CredPrice <> 0))
+        INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice, InvCode, RDType, RDNo)
+        SELECT @FinancYear, @Temp, @idAutoDoc, a.TotalAccCode, d.Ast, i.DetailCode, @Desc + N' - ' + c.CatName,
+            CASE WHEN d.RDType = 1 THEN ROUND(SUM(d.Price), 0) ELSE 0 END, CASE WHEN d.RDType = 1 THEN 0 ELSE ROUND(SUM(d.Price), 0) END, d.InvCode, d.RDType, d.RDNo
+        FROM (SELECT r.GoodCode, r.Price, r.InvCode, r.RDType, r.RDNo,
+                CASE WHEN dbo.INA_fnAmani(r.GoodCode, r.BatchNo, r.BatchYear) = 1 THEN @AmaniAstCode ELSE @GatiAstCode END AS Ast
+            FROM GoodRecDlv r WHERE r.idRD = @idRD) d
+        JOIN Good g ON g.GoodCode = d.GoodCode JOIN GoodCategory c ON c.CatCode = g.CatCode JOIN Inventory i ON i.InvCode = d.InvCode
+        LEFT JOIN A_AstAccIdent a ON a.AstAccCode = d.Ast
+        GROUP BY d.Ast, a.TotalAccCode, i.DetailCode, c.CatName, d.InvCode, d.RDType, d.RDNo
+        SELECT @idRD = MIN(idRD) FROM #RD WHERE idRD > @idRD
+    END
+    RETURN 0
+END
+GO
+-- Lines of receipts/deliveries of @FinancYear whose batches frmBatchUpdate corrects: of type @RDType (1, 2; -1 both), warehouse @InvCode
+-- (-1 each), number @RDNo (-1 each), goods like @GoodCode, dated @FDate..@TDate where they are dates; RDType is the label the screen
+-- reads ("رسيد" a receipt, "حواله" a delivery), StockLine its running stock (the screen sums it). @BatchSel is the screen's choice of
+-- batches listed beside the lines, which the lines do not depend on; batchDscDest is the description of a batch they are moved to (none yet).
+CREATE FUNCTION dbo.inv_fnRDGoodBatch (@FinancYear nvarchar(4), @RDType smallint, @BatchSel smallint, @InvCode int, @RDNo int, @GoodCode nvarchar(30),
+    @FDate int, @TDate int)
+RETURNS TABLE
+AS
+RETURN
+SELECT CASE WHEN v.RDType = 1 THEN N'رسيد' ELSE N'حواله' END AS RDType, v.TypeNo, v.RecDlvTypeDsc, v.StrDate AS strDate, v.InvCode, i.InvName,
+    v.RDNo, v.idRD AS IdRD, v.RD_UID, v.GoodCode, v.GoodName, v.BatchYear, v.BatchNo, b.batchDsc, v.Amount, 0 AS StockLine, CAST(NULL AS nvarchar(100)) AS batchDscDest
+FROM GoodRecDlvV v JOIN Inventory i ON i.InvCode = v.InvCode
+LEFT JOIN G_GoodBatch b ON b.FinancYear = v.BatchYear AND b.GoodCode = v.GoodCode AND b.BatchNo = v.BatchNo
+WHERE v.FinancYear = @FinancYear AND (@RDType = -1 OR v.RDType = @RDType) AND (@InvCode = -1 OR v.InvCode = @InvCode) AND (@RDNo = -1 OR v.RDNo = @RDNo)
+    AND v.GoodCode LIKE @GoodCode AND (@FDate < 0 OR v.RDDate >= @FDate) AND (@TDate < 0 OR v.RDDate <= @TDate)
+GO
+-- 013 supplier repayment (frmTamin): a month's repayment of consignment supplier group GId (under 416), one row a good, as the screen saves
+-- it; TempDocNo: its voucher (the screen's voucher buttons check rights only, so nothing issues one here).
+CREATE TABLE B_BuzPardakht (
+    Id int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    GId int NOT NULL, FinancYear nvarchar(4) NOT NULL, Month int NOT NULL, GoodCode nvarchar(30) NOT NULL,
+    SaleAmount float NULL, JAmount float NULL, AwardStatus nvarchar(20) NULL, BuyFee float NULL, SaleFee float NULL, SalePrice float NULL,
+    TakhEzaAmount float NULL, PriceTakhType nvarchar(20) NULL, TakhPrice float NULL, MoshPer float NULL, PriceMoshType nvarchar(20) NULL,
+    MoshPrice float NULL, GhabelPrice float NULL, CreditDays float NULL, CreditDaysSale float NULL, BarzPrice float NULL, JPrice float NULL,
+    EstemhalPrice float NULL, SaleAmountNo float NULL, SalePriceNo float NULL, JAmountNo float NULL, JPriceNo float NULL, TaxPrice float NULL,
+    BuyStatusName nvarchar(20) NULL, FromDate nvarchar(10) NULL, ToDate nvarchar(10) NULL, TempDocNo int NULL
+)
+GO
+-- Its archive, which the screen's archive button reads (nothing in the code writes it).
+CREATE TABLE z_Arch_B_BuzPardakht (
+    Id int NOT NULL, GId int NOT NULL, FinancYear nvarchar(4) NOT NULL, Month int NOT NULL, GoodCode nvarchar(30) NOT NULL,
+    SaleAmount float NULL, JAmount float NULL, AwardStatus nvarchar(20) NULL, BuyFee float NULL, SaleFee float NULL, SalePrice float NULL,
+    TakhEzaAmount float NULL, PriceTakhType nvarchar(20) NULL, TakhPrice float NULL, MoshPer float NULL, PriceMoshType nvarchar(20) NULL,
+    MoshPrice float NULL, GhabelPrice float NULL, CreditDays float NULL, CreditDaysSale float NULL, BarzPrice float NULL, JPrice float NULL,
+    EstemhalPrice float NULL, SaleAmountNo float NULL, SalePriceNo float NULL, JAmountNo float NULL, JPriceNo float NULL, TaxPrice float NULL,
+    BuyStatusName nvarchar(20) NULL, FromDate nvarchar(10) NULL, ToDate nvarchar(10) NULL, TempDocNo int NULL
+)
+GO
+-- The repayment draft of supplier group @GId for @FromDate..@ToDate (frmTamin): per good of the group delivered in the range, the amount
+-- delivered (SaleAmountNo; SaleAmount the same), its last receipt fee up to @ToDate (BuyFee) and its sale fee, the price at the fee of
+-- @FeeType (1 buying, 2 sale), its value added tax and levy (TaxPer of the year, A_MaliatArzeshAfzode) and the whole payable, as the screen
+-- computes them again on an edit; BuyStatusName: consignment when that receipt is of type 1107, else final; @Award (1 has, 2 has not) is
+-- AwardStatus. The code says nothing of how award amounts (JAmount), discounts (TakhEzaAmount, MoshPer) or credit days are found: they
+-- come as 0, for the user to type.
+CREATE PROCEDURE Sansp102316 @FinancYear nvarchar(4), @FromDate int, @ToDate int, @Month int, @GId int, @FeeType smallint = 1, @Award smallint = 1
+AS
+BEGIN
+    DECLARE @TaxPer float
+    SELECT @TaxPer = (ISNULL(MaliatPer, 0) + ISNULL(AvarezPer, 0)) / 100.0 FROM A_MaliatArzeshAfzode WHERE FinancYear = @FinancYear
+    SET @TaxPer = ISNULL(@TaxPer, 0)
+    SELECT S.GoodCode, S.GoodName, S.GName, S.CountUnit, S.Amount AS SaleAmount, 0 AS JAmount, CASE WHEN @Award = 1 THEN N'دارد' ELSE N'ندارد' END AS AwardStatus,
+        S.BuyFee, S.SaleFee, ROUND(S.Amount * S.Fee, 0) AS SalePrice, 0 AS TakhEzaAmount, S.FeeName AS PriceTakhType, 0 AS TakhPrice, 0 AS MoshPer,
+        S.FeeName AS PriceMoshType, 0 AS MoshPrice, ROUND(S.Amount * S.Fee, 0) + ROUND(ROUND(S.Amount * S.Fee, 0) * @TaxPer, 0) AS GhabelPrice,
+        0 AS CreditDays, 0 AS CreditDaysSale, ROUND(S.Amount * S.Fee, 0) AS BarzPrice, 0 AS JPrice, 0 AS EstemhalPrice, S.Amount AS SaleAmountNo,
+        ROUND(S.Amount * S.Fee, 0) AS SalePriceNo, 0 AS JAmountNo, 0 AS JPriceNo, ROUND(ROUND(S.Amount * S.Fee, 0) * @TaxPer, 0) AS TaxPrice, @TaxPer AS TaxPer,
+        CASE WHEN S.BuyType = 1107 THEN N'امانی' ELSE N'قطعی' END AS BuyStatusName, dbo.NtoD(@FromDate) AS FromDate, dbo.NtoD(@ToDate) AS ToDate
+    FROM (SELECT T.*, CASE WHEN @FeeType = 2 THEN T.SaleFee ELSE T.BuyFee END AS Fee, CASE WHEN @FeeType = 2 THEN N'فی فروش' ELSE N'فی خرید' END AS FeeName
+        FROM (SELECT V.GoodCode, G.GoodName, G.GName, G.CountUnit, SUM(V.Amount) AS Amount, ISNULL(MAX(G0.SaleFee), 0) AS SaleFee,
+                ISNULL((SELECT TOP 1 R.Fee FROM GoodRecDlvV R WHERE R.RDType = 1 AND R.FinancYear = @FinancYear AND R.GoodCode = V.GoodCode
+                    AND R.RDDate <= @ToDate AND R.Fee IS NOT NULL ORDER BY R.RDDate DESC, R.RD_UID DESC), 0) AS BuyFee,
+                (SELECT TOP 1 R.TypeNo FROM GoodRecDlvV R WHERE R.RDType = 1 AND R.FinancYear = @FinancYear AND R.GoodCode = V.GoodCode
+                    AND R.RDDate <= @ToDate ORDER BY R.RDDate DESC, R.RD_UID DESC) AS BuyType
+            FROM GoodRecDlvV V JOIN GoodV G ON G.GoodCode = V.GoodCode JOIN Good G0 ON G0.GoodCode = V.GoodCode
+            WHERE V.RDType = 2 AND V.FinancYear = @FinancYear AND V.RDDate BETWEEN @FromDate AND @ToDate AND G.GID = @GId
+            GROUP BY V.GoodCode, G.GoodName, G.GName, G.CountUnit) T) S
+    ORDER BY S.GoodCode
+END
+GO
+-- 013 invoice vouchers (frmUpdateFactDocument; report 307 filters it): the lines of the voucher each invoice is posted to (Fact.TempDocNo of its
+-- year) with their loaded account and description kept beside them. No code of the suite sets Fact.TempDocNo, so it lists what is posted there.
+CREATE VIEW Ina_vuDocItemsBasedFact
+AS
+SELECT I.TempDocNo, I.AstAccCode, I.DetailAccCode, I.ArticleDesc, I.DebtPrice, I.CredPrice, F.TypeNo, F.FactNo, F.TGCode, I.idRow AS IdRow, D.AlDocNo,
+    I.AstAccCode AS OldAstAccCode, I.ArticleDesc AS OldArticleDesc, I.FinancYear
+FROM Fact F
+JOIN A_AccDocItems I ON I.FinancYear = F.FinancYear AND I.TempDocNo = F.TempDocNo
+JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear AND D.TempDocNo = I.TempDocNo
+WHERE ISNULL(F.TempDocNo, 0) <> 0
+GO
