@@ -399,7 +399,7 @@ Catch1:
 
             Dim S As String
             Dim M As Integer
-            For I As Integer = 1 To VGood.RowCount - 1
+            For I As Integer = 0 To VGood.RowCount - 1
                 S = String.Format("Select * from Good G where G.GoodCode ='{0}'", QuoteSqlText(VGood.GetRowCellValue(I, "GoodCode")))
                 T = SelectX(S, Nothing, "", True, 0, 200, False, False, 3600)
 
@@ -411,9 +411,9 @@ Catch1:
                     If M < 0 Then GoTo CmdSave_ErrHandlerInsert
                     S = "Update  GoodCompInfo Set "
                     For J As Integer = 1 To VGood.Columns.Count - 2
-                        If Not VGood.Columns(J).Name = "" And (VGood.Columns(J).Name.Contains("Spec") Or VGood.Columns(J).Name.Contains("OtherT")) Then
+                        If Not VGood.Columns(J).FieldName = "" And (VGood.Columns(J).FieldName.Contains("Spec") Or VGood.Columns(J).FieldName.Contains("OtherT")) Then
 
-                            S = S & String.Format("{0} ='{1}' ,", VGood.Columns(J).Name, QuoteSqlText(VGood.GetRowCellValue(I, CStr(J))))
+                            S = S & String.Format("{0} ='{1}' ,", VGood.Columns(J).FieldName, QuoteSqlText(VGood.GetRowCellValue(I, VGood.Columns(J))))
 
                         End If
 
@@ -431,9 +431,9 @@ Catch1:
                     T1 = ""
                     T2 = ""
                     For J As Integer = 1 To VGood.Columns.Count - 2
-                        If Not VGood.Columns(J).Name = "" And (VGood.Columns(J).Name.Contains("Spec") Or VGood.Columns(J).Name.Contains("OtherT")) Then
-                            T1 = T1 & VGood.Columns(J).Name & ","
-                            T2 = T2 & "'" & QuoteSqlText(VGood.GetRowCellValue(I, CStr(J))) & "' " & ","
+                        If Not VGood.Columns(J).FieldName = "" And (VGood.Columns(J).FieldName.Contains("Spec") Or VGood.Columns(J).FieldName.Contains("OtherT")) Then
+                            T1 = T1 & VGood.Columns(J).FieldName & ","
+                            T2 = T2 & "'" & QuoteSqlText(VGood.GetRowCellValue(I, VGood.Columns(J))) & "' " & ","
                         End If
 
                     Next
