@@ -927,11 +927,11 @@ namespace C1.Win.C1FlexGrid
         public void Subtotal(AggregateEnum f) => Subtotal(f, -1, -1, -1, -1, null);
         // groupOn: a group breaks where any column from the first scrollable one up to groupOn changes, and its row takes those columns' values (the caption at groupOn).
         public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn) => Subtotal(f, level, groupOn, totalOn, (string)null);
-        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn, string caption) { copyGroup = true; try { Subtotal(f, level, groupOn < 0 ? groupOn : Math.Min(cols.Fixed, groupOn), groupOn, totalOn, caption); } finally { copyGroup = false; } }
-        bool copyGroup;
+        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn, string caption) => Subtotal(f, level, groupOn < 0 ? groupOn : Math.Min(cols.Fixed, groupOn), groupOn, totalOn, caption, true);
         public void Subtotal(AggregateEnum f, int level, string groupOn, string totalOn) => Subtotal(f, level, cols.IndexOf(groupOn), cols.IndexOf(groupOn), cols.IndexOf(totalOn), null);
         public void Subtotal(AggregateEnum f, int level, string groupOn, string totalOn, string caption) => Subtotal(f, level, cols.IndexOf(groupOn), cols.IndexOf(groupOn), cols.IndexOf(totalOn), caption);
-        public void Subtotal(AggregateEnum f, int level, int groupFrom, int groupTo, int totalOn, string caption)
+        public void Subtotal(AggregateEnum f, int level, int groupFrom, int groupTo, int totalOn, string caption) => Subtotal(f, level, groupFrom, groupTo, totalOn, caption, false);
+        void Subtotal(AggregateEnum f, int level, int groupFrom, int groupTo, int totalOn, string caption, bool copyGroup)
         {
             FinishEditing(true);
             if (f == AggregateEnum.Clear)
