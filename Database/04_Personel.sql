@@ -63,6 +63,24 @@ BEGIN
     SELECT COUNT(*) AS Cnt FROM P_PreSalaryOrder
 END
 GO
+-- Rank promotion (frmRtbCheck, one call per ticked person of P_fnRtbCheck's list): a draft order copied from the person's order in force,
+-- one rank (EmpLevel) up; for official staff (EmpType 0) the rank pay Sal4 is the group's rtbPrice x rank x 30, as the order screen
+-- fills it (Find_Pay), and stays as it was where that gives 0. Number, type, dates, calculation month, back pay and text from the screen.
+-- The list's months and date come along and are not kept: a draft holds no rank date (the personnel file keeps it).
+CREATE PROCEDURE P_spIncOrderRotbeh @Pcode int, @Months int, @Date int, @OrderNo nvarchar(30), @OrderType int, @OrderDate int, @OrderDateStr nvarchar(10),
+    @ActDate int, @ActDateStr nvarchar(10), @CalcYear int, @CalcMonth int, @AutoDelay smallint, @ExpireDateStr nvarchar(10), @ExpireDate int, @OrderDesc nvarchar(250)
+AS
+BEGIN
+    INSERT INTO P_PreSalaryOrder (Pcode, CostCode, DepId, AstGroupCode, idOrderType, EmpLevel, idPost, idJobCode, Sal1, Sal2, Sal3, Sal4, Sal5, Sal6, Sal7, Sal8, Sal9, Sal10, Sal11, Sal12,
+                                  SalaryType, [Group], Base, OrderDate, ExpireDate, ExpireDateStr, OrderDatestr, ActDate, ActDatestr, OrderDesc, OrderNo, AutoDelay, CalcYear, CalcMonth)
+    SELECT O.Pcode, O.CostCode, O.DepId, O.AstGroupCode, @OrderType, ISNULL(O.EmpLevel, 0) + 1, O.idPost, O.idJobCode, O.Sal1, O.Sal2, O.Sal3,
+           CASE WHEN P.EmpType = 0 AND ISNULL(R.rtbPrice, 0) <> 0 THEN R.rtbPrice * (ISNULL(O.EmpLevel, 0) + 1) * 30 ELSE O.Sal4 END,
+           O.Sal5, O.Sal6, O.Sal7, O.Sal8, O.Sal9, O.Sal10, O.Sal11, O.Sal12, O.SalaryType, O.[Group], O.Base,
+           @OrderDate, ISNULL(@ExpireDate, 0), @ExpireDateStr, @OrderDateStr, @ActDate, @ActDateStr, @OrderDesc, @OrderNo, @AutoDelay, @CalcYear, @CalcMonth
+    FROM P_SalaryOrderLast O JOIN P_Personel P ON P.Pcode = O.Pcode LEFT JOIN P_BaseRate R ON R.[Group] = O.[Group]
+    WHERE O.Pcode = @Pcode AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = @Pcode)
+END
+GO
 -- The month whose work is entered now: the one after the last calculated month.
 CREATE VIEW PF16_V1 AS
 SELECT CASE WHEN Moonth = 12 THEN Yeeaar + 1 ELSE Yeeaar END AS yeeaar, CASE WHEN Moonth = 12 THEN 1 ELSE Moonth + 1 END AS moonth FROM P_CalcMonth

@@ -60,7 +60,7 @@ Public Class SalaryJobs3Tests
     End Sub
     ' The annual raise saved once is shown again with its calculation month (1405/02, not "1405/2_" in the month box's mask), so saving it again
     ' with another rate replaces the drafts without the month retyped; the rank check shows the same saved fields, lists the staff due a rank
-    ' with their order's level, and the issue passes the screen's checks (it goes on to P_spIncOrderRotbeh, whose rank rule no code gives).
+    ' with their order's level, and the issue passes the screen's checks (on to P_spIncOrderRotbeh: PersonelJobs2Tests).
     <Fact>
     Public Sub AnnualRaiseAndRankCheckTakeTheSavedCalcMonth()
         TwoEmployees()
