@@ -67,4 +67,38 @@ Public Class SaleJobs5Tests
                              End Sub)
         Assert.Empty(Rows("Select F.GoodCode From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9851"))
     End Sub
+
+    ' Account definition (frmAccDefinition): a detail account picked under its total is renamed through its dialog (the
+    ' update button), then deleted once confirmed, and its emptied total after it; each leaves its grid and the chart.
+    <Fact>
+    Public Sub AccountDefinitionRenamesThenDeletesADetailAccountAndItsTotal()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 118501 Delete From A_TotalAccIdent Where TotalAccCode = 1185" &
+                                   " Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Values (1185, N'پيش پرداخت ماليات', 11, 0)" &
+                                   " Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (118501, N'ماليات تكليفي', 1185)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmAccDefinition)
+                                 Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty)
+                                 Dim TotalRow = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).FirstOrDefault(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = "1185")
+                                 D.fgAccTotal.Select(TotalRow(), 0)
+                                 Assert.Equal("118501", D.fgAccDetails.get_TextMatrix(1, 0))
+                                 D.fgAccDetails.Select(1, 0)
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdUpdate_3.PerformClick(), Sub(A)
+                                                                                                                        Assert.Equal("ماليات تكليفي", A.txtAstAccDesc.Text.Trim)
+                                                                                                                        A.txtAstAccDesc.Text = "ماليات تكليفي فروش"
+                                                                                                                        A.cmdSave.PerformClick()
+                                                                                                                    End Sub))
+                                 Assert.Equal({"ماليات تكليفي فروش"}, Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
+                                 D.fgAccDetails.Select(1, 0)
+                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, Accepting(Sub() D._cmdDel_3.PerformClick()))
+                                 Assert.Equal(1, D.fgAccDetails.Rows)
+                                 D.fgAccTotal.Select(TotalRow(), 0)
+                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, Accepting(Sub() D._cmdDel_2.PerformClick()))
+                                 Assert.Equal(0, TotalRow())
+                             End Sub)
+        Assert.Empty(Rows("Select AstAccCode From A_AstAccIdent Where AstAccCode = 118501 Union All Select TotalAccCode From A_TotalAccIdent Where TotalAccCode = 1185"))
+    End Sub
 End Class
