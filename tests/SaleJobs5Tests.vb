@@ -9,31 +9,6 @@ Public Class SaleJobs5Tests
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
     End Function
 
-    ' Runs an action answering Yes or OK to each message box it shows; returns the texts shown.
-    Private Shared Function Accepting(ByVal Act As Action) As List(Of String)
-        Dim Texts As New List(Of String)
-        Ui.Run(Sub()
-                   Dim Tm As New Timer With {.Interval = 300}
-                   AddHandler Tm.Tick, Sub()
-                                           For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                               If F.GetType.Name.Contains("MessageBox") Then
-                                                   Dim Fld = F.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                                   Texts.Add(If(Fld Is Nothing, F.Text, CStr(Fld.GetValue(F))))
-                                                   Dim Ok = F.Controls.OfType(Of Button).FirstOrDefault(Function(B) B.Text.Replace("&", "") = "Yes" OrElse B.Text.Replace("&", "") = "OK")
-                                                   If Ok Is Nothing Then F.Close() Else Ok.PerformClick()
-                                               End If
-                                           Next
-                                       End Sub
-                   Tm.Start()
-                   Try
-                       Act()
-                   Finally
-                       Tm.Dispose()
-                   End Try
-               End Sub)
-        Return Texts
-    End Function
-
     ' Unit pricing (frmUnitPricing): a saved price list shows among the lists (details button) by its group and date; picked
     ' there, it is loaded again with its fees, and deleting it (confirmed) removes its rows and its line of the lists.
     <Fact>
@@ -61,7 +36,7 @@ Public Class SaleJobs5Tests
                                  Members.Invoke(L, "OnClick", EventArgs.Empty)
                                  Assert.True(P.cmdDel.Enabled)
                                  Assert.Equal({"1002 3100"}, Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.get_TextMatrix(I, 3) & " " & G.get_TextMatrix(I, 5)).ToArray)
-                                 Assert.Equal({"آيا رکوردهاي مورد نظر حذف شود", "حذف انجام شد"}, Accepting(Sub() P.cmdDel.PerformClick()))
+                                 Assert.Equal({"آيا رکوردهاي مورد نظر حذف شود", "حذف انجام شد"}, AssetJobsTests.Shown(Sub() P.cmdDel.PerformClick()))
                                  Assert.Equal(1, G.Rows)
                                  Assert.Equal(0, Listed())
                              End Sub)
@@ -93,12 +68,36 @@ Public Class SaleJobs5Tests
                                                                                                                     End Sub))
                                  Assert.Equal({"ماليات تكليفي فروش"}, Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
                                  D.fgAccDetails.Select(1, 0)
-                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, Accepting(Sub() D._cmdDel_3.PerformClick()))
+                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_3.PerformClick()))
                                  Assert.Equal(1, D.fgAccDetails.Rows)
                                  D.fgAccTotal.Select(TotalRow(), 0)
-                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, Accepting(Sub() D._cmdDel_2.PerformClick()))
+                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_2.PerformClick()))
                                  Assert.Equal(0, TotalRow())
                              End Sub)
         Assert.Empty(Rows("Select AstAccCode From A_AstAccIdent Where AstAccCode = 118501 Union All Select TotalAccCode From A_TotalAccIdent Where TotalAccCode = 1185"))
+    End Sub
+
+    ' Branch customers (frmCompanyLimit): a customer's code typed and left shows his details (his credit date, which this
+    ' screen's save leaves empty, too); delete (confirmed) removes his
+    ' details and his detail account and clears the form.
+    <Fact>
+    Public Sub BranchCustomerIsShownByItsCodeThenDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9852 Delete From A_DetailAccIdent Where DetailAccCode = 9852 Delete From A_DetailClass Where ClassCode = 9852" &
+                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9852, N'مشتريان شعب غرب', 2)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9852, N'داروخانه آزمون', 9852)" &
+                                   " Insert Into CompanyPersonIdent (CompanyCode, Manager, Tel, pType) Values (9852, N'احمدي', N'02166660000', 9852)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "اطلاعات تكميلي مشتریان شعب",
+                             Sub(F)
+                                 Dim L = CType(F, Sale.frmCompanyLimit)
+                                 L.CompanyCode.Text = "9852"
+                                 Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(L.CompanyCode, "OnLeave", EventArgs.Empty)))
+                                 Assert.Equal("داروخانه آزمون احمدي", L.DetailAccDesc.Text & " " & L.Manager.Text)
+                                 Assert.Equal({"آيا مطمئن به حذف هستيد ؟"}, AssetJobsTests.Shown(Sub() L.cmdDel.PerformClick()))
+                                 Assert.Equal("", L.CompanyCode.Text & L.DetailAccDesc.Text & L.Manager.Text)
+                             End Sub)
+        Assert.Empty(Rows("Select CompanyCode From CompanyPersonIdent Where CompanyCode = 9852 Union All Select DetailAccCode From A_DetailAccIdent Where DetailAccCode = 9852"))
     End Sub
 End Class

@@ -71,7 +71,8 @@
             ' has to be disabled after them for a freshly loaded record to count as unchanged.
             cmdSave.Enabled = False
             cmdDel.Enabled = True
-            StrDate.Text = rsCompany.Item(0)("CreditDate")
+            ' This screen's save leaves CreditDate null (the credit form of 012 sets it), so null shows the empty mask as FText8 does.
+            StrDate.Text = IIf(IsDBNull(rsCompany.Item(0)("CreditDate")), "____/__/__", rsCompany.Item(0)("CreditDate"))
         End If
 
         rsCompany.Dispose()
