@@ -100,4 +100,47 @@ Public Class SaleJobs5Tests
                              End Sub)
         Assert.Empty(Rows("Select CompanyCode From CompanyPersonIdent Where CompanyCode = 9852 Union All Select DetailAccCode From A_DetailAccIdent Where DetailAccCode = 9852"))
     End Sub
+
+    ' Personnel of sets (frmPersonelSets): a member picked in the chosen set's list and deleted leaves the set (his record stays).
+    <Fact>
+    Public Sub MemberPickedInASetLeavesIt()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985" &
+                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (985, N'مجموعه مركز')" &
+                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9853, 9201, N'رحيمي', N'خريدار', 985)" &
+                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9854, 9201, N'نادري', N'انباردار', 985)")
+               End Sub)
+        Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).Where(Function(X) X <> "").ToArray
+        MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
+                                 P.dbcSets.SelectedValue = 985
+                                 P.cmdRetrieve.PerformClick()
+                                 Assert.Equal({"9853", "9854"}, InSet(G))
+                                 G.Select(Array.IndexOf(InSet(G), "9853") + 1, 1)
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
+                                 Assert.Equal({"9854"}, InSet(G))
+                             End Sub)
+        Assert.Equal({"9853 ", "9854 985"}, Rows("Select PersonID, SetID From CompanyPersonels Where PersonID In (9853, 9854) Order By PersonID"))
+    End Sub
+
+    ' Sets (frmSetIntroduction): the set picked in the grid is deleted and leaves the list.
+    <Fact>
+    Public Sub SetPickedInTheGridIsDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (986, 987) Insert Into S_CompanySets (SetID, SetDesc) Values (986, N'مجموعه شرق') Insert Into S_CompanySets (SetID, SetDesc) Values (987, N'مجموعه غرب')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmSetIntroduction), G = P.vsfCompanySets
+                                 Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).ToList
+                                 G.Select(Listed().IndexOf("986") + 1, 1)
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
+                                 Assert.DoesNotContain("986", Listed())
+                                 Assert.Contains("987", Listed())
+                             End Sub)
+        Assert.Equal({"987"}, Rows("Select SetID From S_CompanySets Where SetID In (986, 987)"))
+    End Sub
 End Class
