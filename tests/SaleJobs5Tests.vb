@@ -143,4 +143,27 @@ Public Class SaleJobs5Tests
                              End Sub)
         Assert.Equal({"987"}, Rows("Select SetID From S_CompanySets Where SetID In (986, 987)"))
     End Sub
+
+    ' A group's price of a good (frmdetailgroupGoodFee): the pair found by its codes is deleted once confirmed; the group's
+    ' other prices stay.
+    <Fact>
+    Public Sub GroupPriceOfAGoodIsFoundThenDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9856) Delete From A_detailGroup Where groupCode = 9856" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9856, N'داروخانه ها')" &
+                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1001', 0, N'', 3300 From A_detailGroup Where groupCode = 9856" &
+                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1002', 0, N'', 4400 From A_detailGroup Where groupCode = 9856")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmdetailgroupGoodFee)
+                                 P.cmdIns.PerformClick()
+                                 P.Groupcode.Text = "9856" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 Assert.Equal("4400", P.Fee.Text)
+                                 Assert.Equal({"آيا مطمئن به حذف هستيد ؟", ".حذف انجام شد"}, AssetJobsTests.Shown(Sub() P.cmdDel.PerformClick()))
+                             End Sub)
+        Assert.Equal({"1001 3300"}, Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9856"))
+    End Sub
 End Class
