@@ -1,0 +1,169 @@
+Imports JMPUB
+Imports Xunit
+
+' 006_Sale screens (ribbon "فروش") as their users take them (fifth file); codes 985x are this file's own.
+Public Class SaleJobs5Tests
+    Private Shared Function Rows(ByVal Sql As String) As String()
+        Dim T As DataTable = Nothing
+        Ui.Run(Sub() T = SQLLib.SelectX(Sql))
+        Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
+    End Function
+
+    ' Unit pricing (frmUnitPricing): a saved price list shows among the lists (details button) by its group and date; picked
+    ' there, it is loaded again with its fees, and deleting it (confirmed) removes its rows and its line of the lists.
+    <Fact>
+    Public Sub SavedPriceListIsFoundAmongTheListsAndDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9851) Delete From A_detailGroup Where groupCode = 9851" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9851, N'بنكداران')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit, L = P.flxDetail
+                                 P.mebDate.Focus()
+                                 P.txtDetailClass.Text = "9851" : P.txtGoodGroup.Text = "1" : P.mebDate.Text = "1405/04/01"
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 3) = "1002")
+                                 G.Select(R, 5) : Assert.True(G.StartEditing(R, 5)) : G.EditText = "3100" : Assert.True(G.FinishEditing())
+                                 Assert.Equal({"عمليات انجام شد"}, Dialogs.Answering(Sub() P._cmdAction_1.PerformClick()))
+                                 Dim Listed = Function() Enumerable.Range(1, L.Rows - 1).FirstOrDefault(Function(I) L.get_TextMatrix(I, 1) = "9851" AndAlso L.get_TextMatrix(I, 3) = "1405/04/01")
+                                 Assert.True(L.Visible)
+                                 Dim K = Listed()
+                                 Assert.True(K > 0)
+                                 P.cmdNew.PerformClick()
+                                 L.Select(K, 1)
+                                 Members.Invoke(L, "OnClick", EventArgs.Empty)
+                                 Assert.True(P.cmdDel.Enabled)
+                                 Assert.Equal({"1002 3100"}, Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.get_TextMatrix(I, 3) & " " & G.get_TextMatrix(I, 5)).ToArray)
+                                 Assert.Equal({"آيا رکوردهاي مورد نظر حذف شود", "حذف انجام شد"}, AssetJobsTests.Shown(Sub() P.cmdDel.PerformClick()))
+                                 Assert.Equal(1, G.Rows)
+                                 Assert.Equal(0, Listed())
+                             End Sub)
+        Assert.Empty(Rows("Select F.GoodCode From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9851"))
+    End Sub
+
+    ' Account definition (frmAccDefinition): a detail account picked under its total is renamed through its dialog (the
+    ' update button), then deleted once confirmed, and its emptied total after it; each leaves its grid and the chart.
+    <Fact>
+    Public Sub AccountDefinitionRenamesThenDeletesADetailAccountAndItsTotal()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 118501 Delete From A_TotalAccIdent Where TotalAccCode = 1185" &
+                                   " Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Values (1185, N'پيش پرداخت ماليات', 11, 0)" &
+                                   " Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (118501, N'ماليات تكليفي', 1185)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها",
+                             Sub(F)
+                                 Dim D = CType(F, Sale.frmAccDefinition)
+                                 Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty)
+                                 Dim TotalRow = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).FirstOrDefault(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = "1185")
+                                 D.fgAccTotal.Select(TotalRow(), 0)
+                                 Assert.Equal("118501", D.fgAccDetails.get_TextMatrix(1, 0))
+                                 D.fgAccDetails.Select(1, 0)
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdUpdate_3.PerformClick(), Sub(A)
+                                                                                                                        Assert.Equal("ماليات تكليفي", A.txtAstAccDesc.Text.Trim)
+                                                                                                                        A.txtAstAccDesc.Text = "ماليات تكليفي فروش"
+                                                                                                                        A.cmdSave.PerformClick()
+                                                                                                                    End Sub))
+                                 Assert.Equal({"ماليات تكليفي فروش"}, Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
+                                 D.fgAccDetails.Select(1, 0)
+                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_3.PerformClick()))
+                                 Assert.Equal(1, D.fgAccDetails.Rows)
+                                 D.fgAccTotal.Select(TotalRow(), 0)
+                                 Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_2.PerformClick()))
+                                 Assert.Equal(0, TotalRow())
+                             End Sub)
+        Assert.Empty(Rows("Select AstAccCode From A_AstAccIdent Where AstAccCode = 118501 Union All Select TotalAccCode From A_TotalAccIdent Where TotalAccCode = 1185"))
+    End Sub
+
+    ' Branch customers (frmCompanyLimit): a customer's code typed and left shows his details (his credit date, which this
+    ' screen's save leaves empty, too); delete (confirmed) removes his
+    ' details and his detail account and clears the form.
+    <Fact>
+    Public Sub BranchCustomerIsShownByItsCodeThenDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9852 Delete From A_DetailAccIdent Where DetailAccCode = 9852 Delete From A_DetailClass Where ClassCode = 9852" &
+                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9852, N'مشتريان شعب غرب', 2)" &
+                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9852, N'داروخانه آزمون', 9852)" &
+                                   " Insert Into CompanyPersonIdent (CompanyCode, Manager, Tel, pType) Values (9852, N'احمدي', N'02166660000', 9852)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "اطلاعات تكميلي مشتریان شعب",
+                             Sub(F)
+                                 Dim L = CType(F, Sale.frmCompanyLimit)
+                                 L.CompanyCode.Text = "9852"
+                                 Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(L.CompanyCode, "OnLeave", EventArgs.Empty)))
+                                 Assert.Equal("داروخانه آزمون احمدي", L.DetailAccDesc.Text & " " & L.Manager.Text)
+                                 Assert.Equal({"آيا مطمئن به حذف هستيد ؟"}, AssetJobsTests.Shown(Sub() L.cmdDel.PerformClick()))
+                                 Assert.Equal("", L.CompanyCode.Text & L.DetailAccDesc.Text & L.Manager.Text)
+                             End Sub)
+        Assert.Empty(Rows("Select CompanyCode From CompanyPersonIdent Where CompanyCode = 9852 Union All Select DetailAccCode From A_DetailAccIdent Where DetailAccCode = 9852"))
+    End Sub
+
+    ' Personnel of sets (frmPersonelSets): a member picked in the chosen set's list and deleted leaves the set (his record stays).
+    <Fact>
+    Public Sub MemberPickedInASetLeavesIt()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985" &
+                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (985, N'مجموعه مركز')" &
+                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9853, 9201, N'رحيمي', N'خريدار', 985)" &
+                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9854, 9201, N'نادري', N'انباردار', 985)")
+               End Sub)
+        Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).Where(Function(X) X <> "").ToArray
+        MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
+                                 P.dbcSets.SelectedValue = 985
+                                 P.cmdRetrieve.PerformClick()
+                                 Assert.Equal({"9853", "9854"}, InSet(G))
+                                 G.Select(Array.IndexOf(InSet(G), "9853") + 1, 1)
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
+                                 Assert.Equal({"9854"}, InSet(G))
+                             End Sub)
+        Assert.Equal({"9853 ", "9854 985"}, Rows("Select PersonID, SetID From CompanyPersonels Where PersonID In (9853, 9854) Order By PersonID"))
+    End Sub
+
+    ' Sets (frmSetIntroduction): the set picked in the grid is deleted and leaves the list.
+    <Fact>
+    Public Sub SetPickedInTheGridIsDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (986, 987) Insert Into S_CompanySets (SetID, SetDesc) Values (986, N'مجموعه شرق') Insert Into S_CompanySets (SetID, SetDesc) Values (987, N'مجموعه غرب')")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmSetIntroduction), G = P.vsfCompanySets
+                                 Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).ToList
+                                 G.Select(Listed().IndexOf("986") + 1, 1)
+                                 Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
+                                 Assert.DoesNotContain("986", Listed())
+                                 Assert.Contains("987", Listed())
+                             End Sub)
+        Assert.Equal({"987"}, Rows("Select SetID From S_CompanySets Where SetID In (986, 987)"))
+    End Sub
+
+    ' A group's price of a good (frmdetailgroupGoodFee): the pair found by its codes is deleted once confirmed; the group's
+    ' other prices stay.
+    <Fact>
+    Public Sub GroupPriceOfAGoodIsFoundThenDeleted()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9856) Delete From A_detailGroup Where groupCode = 9856" &
+                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9856, N'داروخانه ها')" &
+                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1001', 0, N'', 3300 From A_detailGroup Where groupCode = 9856" &
+                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1002', 0, N'', 4400 From A_detailGroup Where groupCode = 9856")
+               End Sub)
+        MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmdetailgroupGoodFee)
+                                 P.cmdIns.PerformClick()
+                                 P.Groupcode.Text = "9856" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                 Assert.Equal("4400", P.Fee.Text)
+                                 Assert.Equal({"آيا مطمئن به حذف هستيد ؟", ".حذف انجام شد"}, AssetJobsTests.Shown(Sub() P.cmdDel.PerformClick()))
+                             End Sub)
+        Assert.Equal({"1001 3300"}, Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9856"))
+    End Sub
+End Class
