@@ -84,6 +84,10 @@ class Engine
             Exec("CREATE TABLE IF NOT EXISTS __viewtypes (view TEXT COLLATE NOCASE, col TEXT COLLATE NOCASE, type TEXT)");
             Exec("CREATE TABLE IF NOT EXISTS __objdates (name TEXT PRIMARY KEY COLLATE NOCASE, created TEXT, modified TEXT, definition TEXT)");
             Exec("CREATE TABLE IF NOT EXISTS __params (routine TEXT COLLATE NOCASE, name TEXT, ord INTEGER, type TEXT, output INTEGER)");
+            // The storage catalogue SQLite has no part of: filegroups and partition schemes (data spaces), partition functions.
+            Exec("CREATE TABLE IF NOT EXISTS __dataspaces (name TEXT PRIMARY KEY COLLATE NOCASE, type TEXT, func TEXT)");
+            Exec("INSERT OR IGNORE INTO __dataspaces (name, type) VALUES ('PRIMARY', 'FG')");
+            Exec("CREATE TABLE IF NOT EXISTS __partfuncs (name TEXT PRIMARY KEY COLLATE NOCASE, on_right INTEGER, fanout INTEGER)");
             if (db.Equals("master", StringComparison.OrdinalIgnoreCase)) Exec("CREATE TABLE IF NOT EXISTS __logins (name TEXT PRIMARY KEY COLLATE NOCASE, password TEXT)");
             SysViews();
             foreach (var other in Directory.GetFiles(Program.DataDir, "*.db").Select(Path.GetFileNameWithoutExtension).Where(n => !n.Equals(db, StringComparison.OrdinalIgnoreCase)).Take(8))
@@ -150,6 +154,13 @@ class Engine
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_triggers\" AS SELECT name, disabled AS is_disabled, 1000000 + rowid AS object_id FROM main.__procs WHERE kind = 'TR'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_sql_modules\" AS SELECT o.id AS object_id, d.definition AS definition FROM sysobjects o JOIN main.__objdates d ON d.name = o.name WHERE o.xtype IN ('V','P','FN','IF','TF','TR')");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_identity_columns\" AS SELECT m.rowid AS object_id, p.name AS name, p.cid + 1 AS column_id FROM main.sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND p.pk = 1 AND m.sql LIKE '%AUTOINCREMENT%'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_data_spaces\" AS SELECT name, rowid AS data_space_id, type, CASE type WHEN 'FG' THEN 'ROWS_FILEGROUP' ELSE 'PARTITION_SCHEME' END AS type_desc, CASE rowid WHEN 1 THEN 1 ELSE 0 END AS is_default, func FROM main.__dataspaces");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_filegroups\" AS SELECT name, data_space_id, type, type_desc, is_default FROM \"sys_data_spaces\" WHERE type = 'FG'");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_partition_functions\" AS SELECT name, rowid AS function_id, 'R' AS type, 'RANGE' AS type_desc, fanout, on_right AS boundary_value_on_right FROM main.__partfuncs");
+        Exec("CREATE TEMP VIEW IF NOT EXISTS \"sys_partition_schemes\" AS SELECT d.name, d.data_space_id, d.type, d.type_desc, f.function_id FROM \"sys_data_spaces\" d JOIN \"sys_partition_functions\" f ON f.name = d.func WHERE d.type = 'PS'");
+        // The database's one data file (in PRIMARY, named after the database) is its SQLite file; its log is SQLite's write-ahead log.
+        string file = FileOf(DbName).Replace("'", "''"), dbn = DbName.Replace("'", "''");
+        Exec($"CREATE TEMP VIEW IF NOT EXISTS \"sys_database_files\" AS SELECT 1 AS file_id, 0 AS type, 'ROWS' AS type_desc, 1 AS data_space_id, '{dbn}' AS name, '{file}' AS physical_name UNION ALL SELECT 2, 1, 'LOG', 0, '{dbn}_log', '{file}-wal'");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_parameters\" AS SELECT 'dbo' AS SPECIFIC_SCHEMA, routine AS SPECIFIC_NAME, ord AS ORDINAL_POSITION, CASE output WHEN 1 THEN 'INOUT' ELSE 'IN' END AS PARAMETER_MODE, name AS PARAMETER_NAME, type AS DATA_TYPE FROM main.__params");
         Exec("CREATE TEMP VIEW IF NOT EXISTS \"information_schema_routines\" AS SELECT name AS ROUTINE_NAME, 'dbo' AS ROUTINE_SCHEMA, CASE kind WHEN 'P' THEN 'PROCEDURE' ELSE 'FUNCTION' END AS ROUTINE_TYPE FROM main.__procs");
     }
@@ -1124,7 +1135,39 @@ class Engine
             }
             return;
         }
-        if (first.Is("ALTER") && t[a + 1].Is("DATABASE")) return;
+        if (first.Is("ALTER") && t[a + 1].Is("DATABASE"))
+        {
+            // A filegroup added is kept in the catalogue (sys.filegroups); other database options change nothing here.
+            if (a + 5 < b && t[a + 3].Is("ADD") && t[a + 4].Is("FILEGROUP"))
+            {
+                string m = AttachDb(Translator.NameText(t[a + 2])) ?? "main", fg = t[a + 5].Last;
+                if (Scalar($"SELECT 1 FROM {m}.__dataspaces WHERE name = @n", ("@n", fg)) != null) throw new SqlError(1828, $"The logical file name \"{fg}\" is already in use. Choose a different name.");
+                Scalar($"INSERT INTO {m}.__dataspaces (name, type) VALUES (@n, 'FG')", ("@n", fg));
+            }
+            return;
+        }
+        // A partition function (its boundaries give fanout partitions) and a scheme that places them on filegroups are kept in the catalogue.
+        if (first.Is("CREATE") && t[a + 1].Is("PARTITION"))
+        {
+            string nm = t[a + 3].Last;
+            if (Scalar("SELECT 1 FROM main.__partfuncs WHERE name = @n UNION ALL SELECT 1 FROM main.__dataspaces WHERE name = @n", ("@n", nm)) != null) throw new SqlError(2714, $"There is already an object named '{nm}' in the database.");
+            int k = a + 4; while (k < b && !t[k].Is("VALUES") && !t[k].Is("TO") && !t[k].Is("PARTITION")) k++;
+            if (t[a + 2].Is("FUNCTION"))
+            {
+                int right = Enumerable.Range(a + 4, k - a - 4).Any(i => t[i].Is("RANGE") && t[i + 1].Is("RIGHT")) ? 1 : 0;
+                Scalar("INSERT INTO main.__partfuncs (name, on_right, fanout) VALUES (@n, @r, @f)", ("@n", nm), ("@r", right), ("@f", SplitCommas(t, k + 2, Close(t, k + 1) - 1).Count + 1));
+                return;
+            }
+            string fn = t[k + 1].Last; int e = k + 2; while (e < b && !t[e].Is("TO")) e++;
+            bool all = t[e - 1].Is("ALL");
+            var fgs = SplitCommas(t, e + 2, Close(t, e + 1) - 1).Select(x => t[x.a].Last).ToList();
+            if (Scalar("SELECT fanout FROM main.__partfuncs WHERE name = @n", ("@n", fn)) is not long fanout) throw new SqlError(208, $"Invalid object name '{fn}'.");
+            foreach (var g in fgs)
+                if (Scalar("SELECT 1 FROM main.__dataspaces WHERE name = @n AND type = 'FG'", ("@n", g)) == null) throw new SqlError(1921, $"Invalid filegroup '{g}' specified.");
+            if (!all && fgs.Count < fanout) throw new SqlError(7707, $"The associated partition function '{fn}' generates more partitions than there are file groups mentioned in the scheme '{nm}'.");
+            Scalar("INSERT INTO main.__dataspaces (name, type, func) VALUES (@n, 'PS', @f)", ("@n", nm), ("@f", fn));
+            return;
+        }
         // A SQL login is kept in master with its password (the TDS login checks it); users, roles and schemas are not kept.
         if ((first.Is("CREATE") || first.Is("DROP")) && t[a + 1].Is("LOGIN"))
         {
