@@ -1,0 +1,62 @@
+Imports JMPUB
+Imports Xunit
+
+' 014_Config ("پيكربندي"), rights given on the rights screen as the program then keeps them from the user who logs in.
+Public Class BuyConfigJobs3Tests
+    ' A user type given the right to read the goods list and not the warehouses list: its user, logged in, finds only the goods list in the
+    ' report tree that the ribbon opens, and it opens.
+    <Fact>
+    Public Sub ReportTheRightsRefuseIsNotOfferedToTheUserLoggedIn()
+        Dim Clean = "Delete From Z_UserAccess Where UserTypeCode = 96 Delete From Z_Usersys Where UserCode = 96 Delete From I_UserTypeInvAllow Where UserTypeCode = 96" &
+                    " Delete From Z_UserType Where UserTypeCode = 96 Delete From Z_Users Where UserCode = 96"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX(Clean & " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (96, N'كاربر گزارش', N'test96', N'')" &
+                                   " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 96, N'نوع گزارش')" &
+                                   " Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 96, 96)" &
+                                   " Update I_UserTypeInvAllow Set AllowFlag = 1 Where SysCode = 3 And UserTypeCode = 96 And InvCode = 1")
+               End Sub)
+        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
+            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
+            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
+            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = 96)
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
+            G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 0) = "9503001")
+            Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, "chkRead"), "OnClick", EventArgs.Empty)
+            Assert.Equal({"تغييرات ثبت شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdPost")))
+        End Sub)
+        Ui.Run(Sub()
+                   InvAcc.DevTools.CloseConnection()
+                   Pub1.SystemID = 3
+                   Pub1.objConnect.SetUserId = "test96"
+                   Pub1.objConnect.SetPass = ""
+                   Dim Result As Short
+                   Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+                   Assert.Equal(1S, Result)
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "حسابداري انبار").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "گزارشها سیستم")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim F = Application.OpenForms.OfType(Of InvAcc.frmReports).Single
+                       Try
+                           Dim N = F.reportTree.Nodes.Find("N1", True).Single.Nodes.Cast(Of TreeNode).Single
+                           Assert.Equal("N1 R503001", N.Name)
+                           N.EnsureVisible()
+                           Members.Invoke(F.reportTree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, N.Bounds.X + 2, N.Bounds.Y + 2, 0))
+                           Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F.reportTree, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(N, MouseButtons.Left, 1, N.Bounds.X + 2, N.Bounds.Y + 2))))
+                           Assert.Single(F.MdiChildren.OfType(Of InvAcc.frmReportGenerator))
+                       Finally
+                           F.Close()
+                       End Try
+                   Finally
+                       M.Close()
+                       InvAcc.DevTools.CloseConnection()
+                       TestDb.LoggedIn()
+                       SQLLib.ExecuteX(Clean)
+                   End Try
+               End Sub)
+    End Sub
+End Class
