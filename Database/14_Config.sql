@@ -5,6 +5,13 @@ CREATE TABLE I_RDTypeClass (
     ClassName nvarchar(100) NOT NULL
 )
 GO
+-- The classes of receipt/delivery types that the code names (no screen adds them): purchase and consumption (the seeded types 101
+-- and 201), the stock carried into the next year (frmConvertFinance, I_spBLDGRDlvFin) and stocktaking (frmInvVerify_DelRecDlv).
+INSERT INTO I_RDTypeClass (ClassCode, ClassName) VALUES (1, N'خريد')
+INSERT INTO I_RDTypeClass (ClassCode, ClassName) VALUES (2, N'مصرف')
+INSERT INTO I_RDTypeClass (ClassCode, ClassName) VALUES (6, N'انتقال موجودي به سال آينده')
+INSERT INTO I_RDTypeClass (ClassCode, ClassName) VALUES (10, N'انبارگرداني')
+GO
 IF OBJECT_ID('GoodRDType') IS NULL
 CREATE TABLE GoodRDType (
     RDType smallint NOT NULL,

@@ -59,4 +59,29 @@ Public Class BuyConfigJobs3Tests
                    End Try
                End Sub)
     End Sub
+    ' The delivery type 201 loaded by its code (on leaving the box) with its class; its description changed and saved; a copy saved under the
+    ' next code (Similar) keeps its class, and is deleted.
+    <Fact>
+    Public Sub ReceiptTypeIsLoadedChangedCopiedAndDeleted()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        Dim Kept = Function() BuyConfigJobsTests.Rows("Select RecDlvType, RecDlvTypeDsc, RDClassCode From GoodRDType Where RDType = 2 Order By RecDlvType")
+        Dim Copy = CStr(TestDb.Scalar("Select Max(RecDlvType) + 1 From GoodRDType"))
+        AssetJobsTests.Screen("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+            AssetJobsTests.Box(Of RadioButton)(F, "_optRDType_1").Checked = True
+            Dim Code = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvType"), Desc = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvTypeDesc")
+            Code.Text = "201"
+            Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+            Assert.Equal("حواله مصرف 2 مصرف", Desc.Text & " " & AssetJobsTests.Box(Of TextBox)(F, "txtRDClassCode").Text & " " & AssetJobsTests.Box(Of ComboBox)(F, "cmbRDClassCode").Text)
+            Desc.Text = "حواله مصرف داخلي"
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSaveRD")))
+            Assert.Equal("201 حواله مصرف داخلي 2", Kept())
+            AssetJobsTests.Click(F, "cmdSimilarRD")
+            Assert.Equal(Copy, Code.Text)
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSaveRD")))
+            Assert.Equal("201 حواله مصرف داخلي 2 | " & Copy & " حواله مصرف داخلي 2", Kept())
+            Assert.Equal({"حذف شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdDeleteRD")))
+        End Sub)
+        Assert.Equal("201 حواله مصرف داخلي 2", Kept())
+        Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRDType Set RecDlvTypeDsc = N'حواله مصرف' Where RDType = 2 And RecDlvType = 201"))
+    End Sub
 End Class
