@@ -125,9 +125,6 @@ Friend Class frmDocControl
                 PrgInsDelDoc.Minimum = 0
 
                 BackgroundWorker1.RunWorkerAsync()
-                If flxDocControl.Rows > 2 Then
-                    ChkSelAllRD.Checked = True
-                End If
 
                 '--------------------------------------------------------------------------
                 '-End     CMDRET_Click()
@@ -722,6 +719,8 @@ ErrHandler:
             PrgInsDelDoc.Maximum = flxDocControl.Rows - 1
             flxDocControl.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
             Me.Cursor = Cursors.Default
+            ' A reloaded list (CmdRet) is ticked whole once the worker has filled it, not while it fills it.
+            If ClickType = 3 And flxDocControl.Rows > 2 Then ChkSelAllRD.Checked = True
             If Not e.Cancelled Then
 
                 lblDesc.ForeColor = System.Drawing.Color.Green
