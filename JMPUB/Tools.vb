@@ -207,9 +207,9 @@ Public Module Tools
     Public Function ReportFGOLE(ByVal viewName As String, ByVal VSList As Object, Optional ByVal Cluase As String = "", Optional ByVal Append As Boolean = False,
                                 Optional ByVal TableNameFlag As Boolean = True, Optional ByVal UseSecondCnn As Boolean = False, Optional ByVal pTimeOut As Integer = -1,
                                 Optional ByVal ErrLevel As Integer = 1, Optional ByVal Owntrans As IDbTransaction = Nothing, Optional ByVal OrderClause As String = "") As Boolean
-        ' A name is read whole; a select is read as a derived table; a procedure with its arguments (no parentheses, unlike a function's) is run as given.
+        ' A name is read whole; a select is read as a derived table; a procedure with its arguments (no parentheses, unlike a function's) and a batch that declares its variables are run as given.
         If TableNameFlag AndAlso viewName.TrimStart.StartsWith("select", StringComparison.OrdinalIgnoreCase) Then viewName = "(" & viewName & ") V"
-        Dim Stmt As Boolean = Not viewName.Contains("(") AndAlso viewName.Trim.Contains(" ")
+        Dim Stmt As Boolean = (Not viewName.Contains("(") AndAlso viewName.Trim.Contains(" ")) OrElse viewName.TrimStart.StartsWith("declare", StringComparison.OrdinalIgnoreCase)
         Dim Sql As String = If(TableNameFlag, If(Stmt, viewName, " Select * From " & viewName) & If(Cluase = "", "", " Where " & Cluase), viewName)
         Dim Rs As DataTable = SQLLib.SelectX(Sql, Owntrans, OrderClause, True, ErrLevel, If(pTimeOut > 0, pTimeOut, 200), UseSecondCnn)
         If SqlError < 0 Then Return False

@@ -60,9 +60,9 @@ ErrorExit:
         ' This is the same CatCode and CalculateNumber filter that arranggrid uses to decide a row
         ' is locked.
         Dsc_Srch.BackCallQuery = "select DocNo,RecDlvTypeDsc,invCode,RDNo,ItemRow,GoodCode,GoodName,Amount,Fee,Price,CountUnit,RD_UID,idAutoDoc,GP_UID" & " from INA_vwGoodRDPriceDocDelFilter    " & "Where CatCode =" & SqlInteger(flxGood.TextMatrix(flxGood.Row, clCatCode)) & " And CalculateNumber =  " & SqlInteger(flxGood.TextMatrix(flxGood.Row, clCalculateNumber))
-        ' Show is modeless, so arranggrid below runs at once, not after the user has finished in
-        ' frmDocDelete.
-        frm.Show(Me)
+        ' Shown modally, so arranggrid below colours the runs again once the user has deleted the
+        ' documents in frmDocDelete (shown modeless, the run stayed marked as referenced).
+        frm.ShowDialog(Me)
         Call System.Windows.Forms.Application.DoEvents()
         Call arranggrid()
 
