@@ -124,14 +124,19 @@ SELECT * FROM dbo.Ina_fnCalculatePriceListInv(@FinancYear, @ToDate, @CatCode, @G
 GO
 -- Prices a good's deliveries of one day (in one warehouse, or all: NULL) at the weighted average of the stock before them:
 -- the receipts up to that day and the deliveries before it. Fails (and notes why in #GoodList when the caller made it) on a receipt
--- without price, an earlier delivery not priced yet, or no stock; a day without deliveries there has nothing to price.
+-- without price, an earlier delivery not priced yet, or no stock; a day without deliveries there has nothing to price (its update
+-- changes no row: the callers take the rows affected, 0, as done, and -1 of a procedure that ran no update as a failure).
 CREATE PROCEDURE Ina_spAVGCalculatePriceInv @FinancYear nvarchar(4), @GoodCode nvarchar(30), @RDDate int, @SysCode smallint, @UserCode int,
     @InvCode int, @IdCalculate int
 AS
 BEGIN
     DECLARE @Qty float, @Val float, @Err nvarchar(250)
     IF NOT EXISTS (SELECT 1 FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND PricingType <> 0 AND RDType = 2
-        AND RDDate = @RDDate AND (@InvCode IS NULL OR InvCode = @InvCode)) RETURN 0
+        AND RDDate = @RDDate AND (@InvCode IS NULL OR InvCode = @InvCode))
+    BEGIN
+        UPDATE GoodRecDlv SET Fee = Fee WHERE 1 = 0
+        RETURN 0
+    END
     SELECT @Qty = SUM(CASE RDType WHEN 1 THEN Amount ELSE -Amount END), @Val = SUM(CASE RDType WHEN 1 THEN Price ELSE -Price END),
         @Err = MAX(CASE WHEN RDType = 1 AND Price IS NULL THEN N'رسيد بدون مبلغ' WHEN RDType = 2 AND Price IS NULL THEN N'حواله قبلي قيمت گذاري نشده' END)
     FROM GoodRecDlvV WHERE FinancYear = @FinancYear AND GoodCode = @GoodCode AND PricingType <> 0 AND (@InvCode IS NULL OR InvCode = @InvCode)

@@ -50,4 +50,32 @@ Public Class InvAccCosting6Tests
             InvAccCostingTests.Unissued(97601)
         End Try
     End Sub
+
+    ' End-of-period reversal: category 9762's delivery of 1405/09/11 is priced already (4 x 100) when its receipt's fee is corrected to 120;
+    ' the screen lists the good as priced with its days from its first move (09/10) and prices the delivery again: 4 x 120 = 480.
+    <Fact>
+    Public Sub EndOfPeriodReversalPricesAPricedDeliveryAgain()
+        Ui.Run(Sub()
+                   InvAccCostingTests.Seed(9762, 97621)
+                   SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 120, Price = 1200 Where RDType = 1 And RDNo = 97621 And GoodCode = N'9762-1'")
+               End Sub)
+        Dim Texts As New List(Of String)
+        PricingTests.FromRibbon(Of frmCalculatePricing)("برگشت عمليات پايان دوره",
+                   Sub(D)
+                       Assert.Equal("برگشت عمليات پايان دوره", D.Text)
+                       D.cmbCatCode.SelectedValue = 9762
+                       CObj(D.Controls.Find("ChkComboGood", True)(0)).CheckAll()
+                       D.cmdLoadData.PerformClick()
+                       Assert.Equal({"9762-1", "قيمت گذاري شده", "1405/09/10", "1405/09/11"}, {D.flxGoods.TextMatrix(1, 1), D.flxGoods.TextMatrix(1, 6), D.flxGoodDays.TextMatrix(1, 1), D.flxGoodDays.TextMatrix(2, 1)})
+                       Texts = Dialogs.Answering(Sub()
+                                                     D.cmdCalculate.PerformClick()
+                                                     Do Until D.cmdCalculate.Visible
+                                                         Application.DoEvents()
+                                                     Loop
+                                                 End Sub)
+                   End Sub)
+        Assert.Contains("محاسبه انجام شد", Texts)
+        Assert.Equal("120 480", String.Join(" ", SQLLib.SelectX("Select Fee, Price From GoodRecDlv Where RDType = 2 And RDNo = 97622").Rows(0).ItemArray))
+    End Sub
 End Class
+
