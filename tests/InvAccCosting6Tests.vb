@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' Costing of inventory accounting (013_InvAcc) from frmMain's ribbon: the product pricing runs taken back.
+' Costing of inventory accounting (013_InvAcc) from frmMain's ribbon: pricing taken back (product pricing runs with their vouchers, the end-of-period reversal).
 Public Class InvAccCosting6Tests
     ' Product category 31's two pricing runs (1405/09/05 and 09/20; a run of category 1 is not listed): the last priced the delivery of
     ' 09/11, whose voucher holds it (delete refused); the voucher is deleted on the documents screen that the run opens, then the run
