@@ -580,7 +580,7 @@ ErrHand:
         ' than also for the radio being unchecked.
         If eventSender.Checked Then
 
-            ' Index 0 lists types stored with RDType 2, index 1 lists those with RDType 1, and
+            ' Index 0 lists types stored with RDType 1, index 1 lists those with RDType 2, and
             ' index 2 lists the basetype table. All three return TypeCode and typeDesc, which
             ' match the combo's members.
             Select Case optBaseTypeClass.GetIndex(eventSender)
@@ -589,7 +589,7 @@ ErrHand:
                     ' stays shown.
                     cmbBaseTypeNoRD.Text = ""
                     strsql = " SELECT RecDlvType as TypeCode , LTRIM(RTRIM(RecDlvTypeDsc)) as  TypeDesc"
-                    strsql = strsql + " From GoodRDType WHERE   RDType = 2"
+                    strsql = strsql + " From GoodRDType WHERE   RDType = 1"
                     strsql = strsql + " ORDER BY LTRIM(RTRIM(RecDlvTypeDsc))"
 
                     RS_BaseTypeNo = JMPUB.SQLLib.SelectX(strsql)
@@ -597,7 +597,7 @@ ErrHand:
                 Case 1 'تحويل
                     cmbBaseTypeNoRD.Text = ""
                     strsql = " SELECT RecDlvType as TypeCode , LTRIM(RTRIM(RecDlvTypeDsc)) as  TypeDesc"
-                    strsql = strsql + " From GoodRDType WHERE  RDType = 1"
+                    strsql = strsql + " From GoodRDType WHERE  RDType = 2"
                     strsql = strsql + " ORDER BY LTRIM(RTRIM(RecDlvTypeDsc))"
 
                     RS_BaseTypeNo = JMPUB.SQLLib.SelectX(strsql)

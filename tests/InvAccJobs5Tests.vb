@@ -1,0 +1,107 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 013_InvAcc returns taken from an earlier voucher (issue 13): the return types defined in 014's configuration, then a return delivery and a return receipt entered from frmMain.
+Public Class InvAccJobs5Tests
+    Private Shared Function Box(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
+        Return CType(F.Controls.Find(Name, True).Single, T)
+    End Function
+
+    ' Types a cell as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.vsfGoodList.Select(Row, Col)
+        If G.vsfGoodList.Editor Is Nothing Then Assert.True(G.vsfGoodList.StartEditing(Row, Col))
+        G.vsfGoodList.EditText = Value
+        Assert.True(G.vsfGoodList.FinishEditing())
+    End Sub
+
+    ' Runs an action answering the message boxes and the error list (Errdlg) it shows; returns their texts.
+    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+        Dim Errs As New List(Of String)
+        Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
+                                                       For Each L As ListBox In F.Controls.Find("lstErrors", True)
+                                                           Errs.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                       Next
+                                                       F.Close()
+                                                   End Sub)
+        Return Boxes.Concat(Errs).ToList()
+    End Function
+
+    Private Shared Function Stock(ByVal Good As String) As Double
+        Return CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'" & Good & "'"))
+    End Function
+
+    ' The lines of a voucher of warehouse 1 as good x quantity @ the base voucher's number.
+    Private Shared Function Lines(ByVal RDType As Integer, ByVal RDNo As String) As String
+        Return String.Join(" ", SQLLib.SelectX("Select D.GoodCode, D.Amount, B.RDNo From GoodRecDlv D Left Join GoodRecDlv B On B.RD_UID = D.idBaseRD Where D.RDType = " & RDType & " And D.FinancYear = N'1405' And D.InvCode = 1 And D.RDNo = " & Val(RDNo) & " Order By D.ItemRow").Rows.Cast(Of DataRow).Select(Function(R) R(0) & "x" & R(1) & "@" & R(2).ToString))
+    End Function
+
+    ' Defines on 014's "types of receipt/delivery" screen a return type (RDType 1 receipt, 2 delivery) whose lines are taken from a voucher of the given base type (class 1 receipt, 2 delivery).
+    Private Shared Sub ReturnTypeDefined(ByVal RDType As Integer, ByVal No As Integer, ByVal Desc As String, ByVal BaseClass As Integer, ByVal BaseType As Integer)
+        SQLLib.ExecuteX("Delete From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No)
+        MainTests.FromRibbon("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+            Box(Of Button)(F, "cmdNewRD").PerformClick()
+            Box(Of RadioButton)(F, "_optRDType_" & (RDType - 1)).Checked = True
+            Dim Code = Box(Of TextBox)(F, "txtRecDlvType")
+            Code.Text = CStr(No)
+            Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+            Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = Desc
+            Box(Of TextBox)(F, "txtRDClassCode").Text = CStr(RDType)
+            Box(Of CheckBox)(F, "chkBackFlag").Checked = True
+            Box(Of CheckBox)(F, "chkBaseFlagRD").Checked = True
+            Box(Of RadioButton)(F, "_optBaseTypeClass_" & (BaseClass - 1)).Checked = True
+            Box(Of TextBox)(F, "txtBaseNameRD").Text = If(BaseClass = 1, "رسيد", "حواله")
+            Dim Base = Box(Of ComboBox)(F, "cmbBaseTypeNoRD")
+            Base.SelectedIndex = Base.Items.Cast(Of DataRowView).ToList.FindIndex(Function(V) CInt(V("TypeCode")) = BaseType)
+            Box(Of CheckBox)(F, "chkBIReterive").Checked = True
+            Assert.Contains("ثبت شد", Dialogs.Answering(Sub() Box(Of Button)(F, "cmdSaveRD").PerformClick()))
+        End Sub)
+        Assert.Equal("True True " & BaseClass & " " & BaseType & " True", String.Join(" ", SQLLib.SelectX("Select BackFlag, BaseFlag, BaseTypeClass, BaseTypeNo, BIReterive From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No).Rows(0).ItemArray))
+    End Sub
+
+    ' A new voucher of warehouse 1 on the screen of the button with lines (good, quantity), saved; returns its number.
+    Private Shared Function Saved(ByVal Button As String, ByVal ParamArray Items As String()) As String
+        Dim No = ""
+        MainTests.FromRibbon("حسابداري انبار", Button, Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            Shown(Sub() G.cmdNew.PerformClick())
+            Assert.Empty(Shown(Sub()
+                                   For I = 0 To Items.Length - 1 Step 2
+                                       Typed(G, I \ 2 + 1, 5, Items(I))
+                                       Typed(G, I \ 2 + 1, 13, Items(I + 1))
+                                   Next
+                                   G.cmdSave.PerformClick()
+                               End Sub))
+            No = G.mseRDNo.Text
+        End Sub)
+        Return No
+    End Function
+
+    ' A purchase receipt's goods are given back on a return delivery that takes all its lines ("*" on the receipt's number); one line is given back in part, and the stock falls by what went back.
+    <Fact>
+    Public Sub ReturnDeliveryTakesTheReceiptsLinesAndTheStockFalls()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ReturnTypeDefined(2, 2931, "برگشت از خريد", 1, 101)
+        Dim RNo = Saved("رسيد انبار", "1001", "5", "1002", "3")
+        Dim S1 = Stock("1001"), S2 = Stock("1002")
+        MainTests.FromRibbon("حسابداري انبار", "برگشت حواله", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            Shown(Sub() G.cmdNew.PerformClick())
+            Assert.Equal("2931", G.txtTypeNo.Text)
+            G.BaseInv.Text = "1"
+            Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
+            Assert.Empty(Shown(Sub()
+                                   Typed(G, 1, 3, RNo)
+                                   Typed(G, 1, 4, "*")
+                               End Sub))
+            Assert.Equal({"1001", "5", "1002", "3"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13), G.vsfGoodList.TextMatrix(2, 5), G.vsfGoodList.TextMatrix(2, 13)})
+            Assert.Empty(Shown(Sub()
+                                   Typed(G, 2, 13, "1")
+                                   G.cmdSave.PerformClick()
+                               End Sub))
+            Assert.Equal("1001x5@" & Val(RNo) & " 1002x1@" & Val(RNo), Lines(2, G.mseRDNo.Text))
+        End Sub)
+        Assert.Equal({S1 - 5, S2 - 1}, {Stock("1001"), Stock("1002")})
+    End Sub
+End Class
