@@ -16,6 +16,15 @@ Public Class InvAccJobs5Tests
         Assert.True(G.vsfGoodList.FinishEditing())
     End Sub
 
+    ' Picks from a cell's drop-down list the entry that starts with Entry, as a user does.
+    Private Shared Sub Picked(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Entry As String)
+        G.vsfGoodList.Select(Row, Col)
+        If G.vsfGoodList.Editor Is Nothing Then Assert.True(G.vsfGoodList.StartEditing(Row, Col))
+        Dim L = G.vsfGoodList.ComboBoxEditor
+        L.SelectedIndex = L.Items.Cast(Of String).ToList.FindIndex(Function(I) I.StartsWith(Entry))
+        Assert.True(G.vsfGoodList.FinishEditing())
+    End Sub
+
     ' Runs an action answering the message boxes and the error list (Errdlg) it shows; returns their texts.
     Private Shared Function Shown(ByVal Act As Action) As List(Of String)
         Dim Errs As New List(Of String)
@@ -103,5 +112,69 @@ Public Class InvAccJobs5Tests
             Assert.Equal("1001x5@" & Val(RNo) & " 1002x1@" & Val(RNo), Lines(2, G.mseRDNo.Text))
         End Sub)
         Assert.Equal({S1 - 5, S2 - 1}, {Stock("1001"), Stock("1002")})
+    End Sub
+    ' A delivery's line is taken back on a return receipt by its row number on the delivery; part of it comes back and the stock rises by that much.
+    <Fact>
+    Public Sub ReturnReceiptTakesADeliverysLineAndTheStockRises()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ReturnTypeDefined(1, 1931, "برگشت از مصرف", 2, 201)
+        Saved("رسيد انبار", "1001", "6")
+        Dim DNo = Saved("حواله انبار", "1002", "1", "1001", "4")
+        Dim S1 = Stock("1001")
+        MainTests.FromRibbon("حسابداري انبار", "برگشت رسيد", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            Shown(Sub() G.cmdNew.PerformClick())
+            Assert.Equal("1931", G.txtTypeNo.Text)
+            G.BaseInv.Text = "1"
+            Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
+            Assert.Empty(Shown(Sub()
+                                   Typed(G, 1, 3, DNo)
+                                   Picked(G, 1, 4, "2" & vbTab & "1001")
+                               End Sub))
+            Assert.Equal({"1001", "4"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13)})
+            Assert.Empty(Shown(Sub()
+                                   Typed(G, 1, 13, "3")
+                                   G.cmdSave.PerformClick()
+                               End Sub))
+            Assert.Equal("1001x3@" & Val(DNo), Lines(1, G.mseRDNo.Text))
+        End Sub)
+        Assert.Equal(S1 + 3, Stock("1001"))
+    End Sub
+
+    ' Of two return types the second is chosen; a return is refused when dated before its base voucher, and once a receipt's line has gone back in full a further return of it comes with nothing to give and is refused.
+    <Fact>
+    Public Sub ReturnBeforeItsReceiptOrOfALineAlreadyReturnedIsRefused()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ReturnTypeDefined(2, 2931, "برگشت از خريد", 1, 101)
+        ReturnTypeDefined(2, 2932, "برگشت امانی", 1, 101)
+        Dim RNo = Saved("رسيد انبار", "1001", "2")
+        Dim Count = Function() CInt(TestDb.Scalar("Select Count(*) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.TypeNo = 2932 And D.idBaseRD In (Select RD_UID From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = " & Val(RNo) & ")"))
+        MainTests.FromRibbon("حسابداري انبار", "برگشت حواله", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            Dim Taken = Sub()
+                            Shown(Sub() G.cmdNew.PerformClick())
+                            G.dcmTypeNo.SelectedIndex = G.dcmTypeNo.Items.Cast(Of DataRowView).ToList.FindIndex(Function(V) CInt(V("RecDlvType")) = 2932)
+                            Members.Invoke(G.dcmTypeNo, "OnSelectionChangeCommitted", EventArgs.Empty)
+                            Assert.Equal("2932", G.txtTypeNo.Text)
+                            G.BaseInv.Text = "1"
+                            Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
+                            Assert.Empty(Shown(Sub()
+                                                   Typed(G, 1, 3, RNo)
+                                                   Typed(G, 1, 4, "*")
+                                               End Sub))
+                        End Sub
+            Taken()
+            Dim Day = G.mseStrDate.Text
+            G.mseStrDate.Text = "1405/01/05"
+            Assert.Equal({"تاریخ مبنای سطرهای1-" & Day & " ,بعدازتاریخ1405/01/05می باشد تاریخ اصلاح گردد"}, Shown(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal(0, Count())
+            G.mseStrDate.Text = Day
+            Assert.Empty(Shown(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal(1, Count())
+            Taken()
+            Assert.Equal({"1001", "0"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13)})
+            Assert.Equal({"مقدار را وارد كنيد."}, Shown(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal(1, Count())
     End Sub
 End Class

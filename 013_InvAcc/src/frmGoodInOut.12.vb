@@ -230,7 +230,7 @@ Partial Public Class frmGoodInOut
                 ' A choice from that list carries the whole tab-separated entry. It is cut at the
                 ' first tab so only the item row part stays in the cell.
                 If InStr(vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col), vbTab, CompareMethod.Text) > 0 Then
-                    vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col) = Trim(Strings.Left(vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col), InStr(vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col), vbTab, CompareMethod.Text)))
+                    vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col) = Trim(Strings.Left(vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col), InStr(vsfGoodList.TextMatrix(eventArgs.Row, eventArgs.Col), vbTab, CompareMethod.Text) - 1))
                 End If
                 cond = " FinancYear = " & SqlNumber(vsfGoodList.TextMatrix(vsfGoodList.Row, DlvColIndex.FinancYear)) & " and RDBaseNo = " & SqlNumber(vsfGoodList.TextMatrix(vsfGoodList.Row, DlvColIndex.BaseNo)) & " and ItemRow  = " & SqlNumber(vsfGoodList.TextMatrix(vsfGoodList.Row, DlvColIndex.ItemRow)) _
                      & IIf(rsCurRecDlvType.Rows(0)("BaseFlag") And rsCurRecDlvType.Rows(0)("BaseTypeClass") < 3, " and InvCode = " & SqlNumber(BaseInv.Text) & " and RDType = " & rsCurRecDlvType.Rows(0)("BaseTypeClass"), " and TypeNo = " & SqlNumber(vsfGoodList.TextMatrix(vsfGoodList.Row, DlvColIndex.TypeNo)))

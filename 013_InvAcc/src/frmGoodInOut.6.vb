@@ -31,15 +31,16 @@ Partial Public Class frmGoodInOut
             End If
 
             dcmTypeNo.DataSource = adcRecDlvTypeSource
-
-            mRecDlvType = dcmTypeNo.SelectedValue
-            DcmTypeNoValid(mRecDlvType)
-            txtTypeNo.Text = dcmTypeNo.SelectedValue
+            ' Mono's combo takes no row of a list of two or more types here (SelectedIndex -1): the first one is chosen before it is read.
             If dcmTypeNo.SelectedIndex = -1 Then
                 adcRecDlvTypeSource.MoveFirst()
                 dcmTypeNo.SelectedValue = adcRecDlvTypeSource.Current("RecDlvType")
                 txtTypeNo.Text = dcmTypeNo.SelectedValue
             End If
+
+            mRecDlvType = dcmTypeNo.SelectedValue
+            DcmTypeNoValid(mRecDlvType)
+            txtTypeNo.Text = dcmTypeNo.SelectedValue
             Me.Cursor = Cursors.Default
 
 
