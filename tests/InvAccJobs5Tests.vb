@@ -177,4 +177,21 @@ Public Class InvAccJobs5Tests
         End Sub)
         Assert.Equal(1, Count())
     End Sub
+    ' A Persian date typed into the converter turns Gregorian when the user clicks the Gregorian flag (the focus leaves the box for the button); Tab then leaves it as it is.
+    <Fact>
+    Public Sub DateConverterTurnsTheTypedDateWhenTheOtherFlagIsClicked()
+        MainTests.FromRibbon("حسابداري انبار", "تبديل تاريخ", Sub(F)
+            Dim D = CType(F, frmDateConvertor)
+            Assert.True(D.maskDate.Focus())
+            D.maskDate.Text = "1405/01/01"
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               Assert.True(D._optLan_1.Focus())
+                                               D._optLan_1.PerformClick()
+                                           End Sub))
+            Assert.Equal("2026/03/21", D.maskDate.Text)
+            Assert.True(D._optLan_1.Checked)
+            F.SelectNextControl(D._optLan_1, True, True, True, True)
+            Assert.Equal("2026/03/21", D.maskDate.Text)
+        End Sub)
+    End Sub
 End Class
