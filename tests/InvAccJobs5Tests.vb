@@ -69,50 +69,68 @@ Public Class InvAccJobs5Tests
         Assert.Equal("True True " & BaseClass & " " & BaseType & " True", String.Join(" ", SQLLib.SelectX("Select BackFlag, BaseFlag, BaseTypeClass, BaseTypeNo, BIReterive From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No).Rows(0).ItemArray))
     End Sub
 
-    ' A new voucher of warehouse 1 on the screen of the button with lines (good, quantity), saved; returns its number.
+    ' Saves on the screen a new voucher of warehouse 1 with lines (good, quantity); returns its number.
+    Private Shared Function SavedOn(ByVal G As frmGoodInOut, ByVal ParamArray Items As String()) As String
+        Shown(Sub() G.cmdNew.PerformClick())
+        Assert.Empty(Shown(Sub()
+                               For I = 0 To Items.Length - 1 Step 2
+                                   Typed(G, I \ 2 + 1, 5, Items(I))
+                                   Typed(G, I \ 2 + 1, 13, Items(I + 1))
+                               Next
+                               G.cmdSave.PerformClick()
+                           End Sub))
+        Return G.mseRDNo.Text
+    End Function
+
+    ' A new voucher of warehouse 1 on the screen of the button, saved; returns its number.
     Private Shared Function Saved(ByVal Button As String, ByVal ParamArray Items As String()) As String
         Dim No = ""
-        MainTests.FromRibbon("حسابداري انبار", Button, Sub(F)
-            Dim G = CType(F, frmGoodInOut)
-            Shown(Sub() G.cmdNew.PerformClick())
-            Assert.Empty(Shown(Sub()
-                                   For I = 0 To Items.Length - 1 Step 2
-                                       Typed(G, I \ 2 + 1, 5, Items(I))
-                                       Typed(G, I \ 2 + 1, 13, Items(I + 1))
-                                   Next
-                                   G.cmdSave.PerformClick()
-                               End Sub))
-            No = G.mseRDNo.Text
-        End Sub)
+        MainTests.FromRibbon("حسابداري انبار", Button, Sub(F) No = SavedOn(CType(F, frmGoodInOut), Items))
         Return No
     End Function
 
-    ' A purchase receipt's goods are given back on a return delivery that takes all its lines ("*" on the receipt's number); one line is given back in part, and the stock falls by what went back.
+    ' Clicks a button of the main window's warehouse accounting tab; returns the screen it opened.
+    Private Shared Function Opened(ByVal M As frmMain, ByVal Button As String) As frmGoodInOut
+        Dim Before = M.MdiChildren
+        Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "حسابداري انبار").Groups(0).Items.
+                  Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
+        Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+        Return CType(M.MdiChildren.Except(Before).Single, frmGoodInOut)
+    End Function
+
+    ' A purchase receipt's goods are given back on a return delivery, opened while the receipt is still open, that takes all its lines ("*" on the receipt's number); one line is given back in part, and the stock falls by what went back.
     <Fact>
     Public Sub ReturnDeliveryTakesTheReceiptsLinesAndTheStockFalls()
         Ui.Run(AddressOf TestDb.LoggedIn)
         ReturnTypeDefined(2, 2931, "برگشت از خريد", 1, 101)
-        Dim RNo = Saved("رسيد انبار", "1001", "5", "1002", "3")
-        Dim S1 = Stock("1001"), S2 = Stock("1002")
-        MainTests.FromRibbon("حسابداري انبار", "برگشت حواله", Sub(F)
-            Dim G = CType(F, frmGoodInOut)
-            Shown(Sub() G.cmdNew.PerformClick())
-            Assert.Equal("2931", G.txtTypeNo.Text)
-            G.BaseInv.Text = "1"
-            Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
-            Assert.Empty(Shown(Sub()
-                                   Typed(G, 1, 3, RNo)
-                                   Typed(G, 1, 4, "*")
-                               End Sub))
-            Assert.Equal({"1001", "5", "1002", "3"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13), G.vsfGoodList.TextMatrix(2, 5), G.vsfGoodList.TextMatrix(2, 13)})
-            Assert.Empty(Shown(Sub()
-                                   Typed(G, 2, 13, "1")
-                                   G.cmdSave.PerformClick()
-                               End Sub))
-            Assert.Equal("1001x5@" & Val(RNo) & " 1002x1@" & Val(RNo), Lines(2, G.mseRDNo.Text))
-        End Sub)
-        Assert.Equal({S1 - 5, S2 - 1}, {Stock("1001"), Stock("1002")})
+        Ui.Run(Sub()
+                   Dim M As New frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim RNo = SavedOn(Opened(M, "رسيد انبار"), "1001", "5", "1002", "3")
+                       Dim S1 = Stock("1001"), S2 = Stock("1002")
+                       Dim G = Opened(M, "برگشت حواله")
+                       Shown(Sub() G.cmdNew.PerformClick())
+                       Assert.Equal("2931", G.txtTypeNo.Text)
+                       G.BaseInv.Text = "1"
+                       Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
+                       Assert.Empty(Shown(Sub()
+                                              Typed(G, 1, 3, RNo)
+                                              Typed(G, 1, 4, "*")
+                                          End Sub))
+                       Assert.Equal({"1001", "5", "1002", "3"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13), G.vsfGoodList.TextMatrix(2, 5), G.vsfGoodList.TextMatrix(2, 13)})
+                       Assert.Empty(Shown(Sub()
+                                              Typed(G, 2, 13, "1")
+                                              G.cmdSave.PerformClick()
+                                          End Sub))
+                       Assert.Equal("1001x5@" & Val(RNo) & " 1002x1@" & Val(RNo), Lines(2, G.mseRDNo.Text))
+                       Assert.Equal({S1 - 5, S2 - 1}, {Stock("1001"), Stock("1002")})
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
     End Sub
+
     ' A delivery's line is taken back on a return receipt by its row number on the delivery; part of it comes back and the stock rises by that much.
     <Fact>
     Public Sub ReturnReceiptTakesADeliverysLineAndTheStockRises()

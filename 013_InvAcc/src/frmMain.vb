@@ -377,7 +377,8 @@ Public Class frmMain
                     SetMember(Frm, T, S.Substring(0, S.IndexOf("="c)), S.Substring(S.IndexOf("="c) + 1))
                 End If
             Next
-            If Not F(4).StartsWith("!") Then Frm.MdiParent = Me
+            ' A screen gets its own binding context: Mono joins a list the designer bound to its data only when the context changes, which a second screen of this window never saw (its lists stayed empty).
+            If Not F(4).StartsWith("!") Then Frm.MdiParent = Me : Frm.BindingContext = New BindingContext
             AddHandler Frm.VisibleChanged, Sub() WasShown = True
             If Method <> "" Then
                 Dim Name As String = Method.Substring(0, Method.IndexOf("("c)), A() As String = Args(Method)
