@@ -212,4 +212,32 @@ Public Class InvAccJobs5Tests
             Assert.Equal("2026/03/21", D.maskDate.Text)
         End Sub)
     End Sub
+    ' A warehouse code typed into the receipt's code box chooses that warehouse when the box is left; an unknown code empties the box.
+    <Fact>
+    Public Sub WarehouseCodeTypedOnTheReceiptChoosesTheWarehouse()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From I_UserTypeInvAllow Where InvCode = 75 Delete From Inventory Where InvCode = 75" &
+                                   " Insert Into Inventory (InvCode, InvName, InvType) Values (75, N'انبار دوم', 1)" &
+                                   " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 75, AllowFlag From I_UserTypeInvAllow Where InvCode = 1")
+                   DevTools.CloseConnection()
+               End Sub)
+        Try
+            MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+                Dim G = CType(F, frmGoodInOut)
+                Dim Code = Sub(T As String)
+                               G.txtInvCode.Text = T
+                               Assert.Empty(Shown(Sub() Members.Invoke(G.txtInvCode, "OnValidating", New ComponentModel.CancelEventArgs)))
+                           End Sub
+                Code("75")
+                Assert.Equal({"75", "انبار دوم"}, {G.txtInvCode.Text, Trim(G.dcmInvCode.Text)})
+                Code("1")
+                Assert.Equal({"1", "انبار مركزي"}, {G.txtInvCode.Text, Trim(G.dcmInvCode.Text)})
+                Code("76")
+                Assert.Equal("", G.txtInvCode.Text)
+            End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_UserTypeInvAllow Where InvCode = 75 Delete From Inventory Where InvCode = 75"))
+        End Try
+    End Sub
 End Class

@@ -305,7 +305,8 @@ OnError:
 
         ' The typed code selects the matching warehouse. With no match, the code, type number and
         ' type name are cleared. Cancel is never set, so focus always moves on.
-        dcmInvCode.SelectedValue = Trim(txtInvCode.Text)
+        ' The code is given in the list's own type: Mono's combo matches a value without converting it (the text "1" found no warehouse).
+        dcmInvCode.SelectedValue = Convert.ChangeType(Val(txtInvCode.Text), Invs.Columns("InvCode").DataType)
         If dcmInvCode.SelectedIndex = -1 Then
             txtInvCode.Text = ""
             txtTypeNo.Text = ""
