@@ -110,6 +110,8 @@ Partial Friend Class frmRecPay_new
                 credittime = IIf(Tools.NullCheck(rs1.Rows(0)("CMaxCreditCheq"), 0) <> 0, Tools.NullCheck(rs1.Rows(0)("CMaxCreditCheq"), 0), Tools.NullCheck(Pub1.rsConfig(0)("MaxCreditCheq"), 0))
             End If
 
+            txtTotal.Text = "0"
+            txtdiffTotalcreditdays.Text = "0"
             For ir = 1 To fgList.Rows - 1
 
                 If Val(fgList.ValueMatrix(ir, 5)) > 0 Then
