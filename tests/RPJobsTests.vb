@@ -16,7 +16,7 @@ Public Class RPJobsTests
     End Sub
 
     ' Runs an action answering its message boxes and the error list (Errdlg); returns their texts.
-    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+    Friend Shared Function Shown(ByVal Act As Action) As List(Of String)
         Dim Errs As New List(Of String)
         Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
                                                        For Each L As ListBox In F.Controls.Find("lstErrors", True)
@@ -37,14 +37,18 @@ Public Class RPJobsTests
                                                    End Sub)
     End Function
 
-    ' One row of the voucher: the source/use chosen from its list, the payer/payee by search, the amount; the row button puts it in the grid.
-    Private Shared Sub Row(ByVal F As RP.frmRecPay_new, ByVal RPID As Integer, ByVal Payer As String, ByVal Price As Decimal, ByVal Desc As String)
-        F.RPDsc.Value = RPID
+    ' One row of the voucher: the source/use typed by its code (Tab leaves the box), the payer/payee by search, the amount, the credit days if given;
+    ' the row button puts it in the grid.
+    Friend Shared Sub Row(ByVal F As RP.frmRecPay_new, ByVal RPID As Integer, ByVal Payer As String, ByVal Price As Decimal, ByVal Desc As String, Optional ByVal Days As String = "")
+        F.txtRPID.Text = RPID.ToString()
+        Members.Invoke(F, "txtRPID_Validating", F.txtRPID, New System.ComponentModel.CancelEventArgs())
+        Assert.Equal(RPID, CInt(F.RPDsc.Value))
         Assert.True(F.DetailCode1.Visible)
         Assert.Empty(Searched(F, Payer))
         Members.Invoke(F, "DetailCode1_Leave", F.DetailCode1, EventArgs.Empty)
         F.RowPrice.Value = Price
         F.RowDesc.Text = Desc
+        If Days <> "" Then F.CreditDays.Text = Days
         Assert.Empty(Shown(Sub() F.cmdRowSave.PerformClick()))
     End Sub
 
@@ -185,7 +189,14 @@ Public Class RPJobsTests
             Dim F = CType(G, RP.frmSUse)
             If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
             F.RPID.Text = "9421"
-            F.AstCode.Text = "61101"
+            ' The account box is closed: the account comes from its help search.
+            Assert.Empty(Dialogs.Answering(Of frmDescSearch)(Sub() F.cmdHelp.PerformClick(),
+                Sub(S)
+                    S.Description.Text = "فروش كالا"
+                    S.Command1.PerformClick()
+                    S.cmdOk.PerformClick()
+                End Sub))
+            Assert.Equal("61101", F.AstCode.Text)
             Assert.Equal({".شرح را وارد كنيد"}, Shown(Sub() F.cmdSave.PerformClick()))
             F.RPDsc.Text = "فروش اقساطي"
             Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
@@ -213,7 +224,7 @@ Public Class RPJobsTests
 
     ' Opens the N-th ribbon button of the tab with this caption (the two bank reconciliations share theirs), as MainTests.FromRibbon does.
     ' frmRecPay_new takes its MDI parent from Application.OpenForms("frmMain"): a main window another test left open goes first.
-    Private Shared Sub FromRibbon(ByVal Button As String, ByVal N As Integer, ByVal Check As Action(Of Form))
+    Friend Shared Sub FromRibbon(ByVal Button As String, ByVal N As Integer, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    For Each Old As Form In Application.OpenForms.Cast(Of Form).Where(Function(X) X.Name = "frmMain").ToList()
@@ -233,7 +244,7 @@ Public Class RPJobsTests
     End Sub
 
     ' A cheque of the bank 9412 paid to the supplier from the ribbon's payment screen.
-    Private Shared Sub ChequePaid(ByVal CheqNo As String, ByVal Price As Decimal, ByVal CheqDate As String)
+    Friend Shared Sub ChequePaid(ByVal CheqNo As String, ByVal Price As Decimal, ByVal CheqDate As String)
         FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = Price
@@ -422,13 +433,19 @@ Public Class RPJobsTests
     <Fact>
     Public Sub PrintedChequeIsListedByItsPayeeAndItsStateIsSet()
         Dim States As New List(Of String), Payee = "شركت آزمون چاپ " & Environment.TickCount
+        Seeded()
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9471 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9471, N'" & Payee & "', 3)")
         FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.StrCheqDate.Text = "1405/10/20"
             F.ntxtPrice.Value = 7700000
             F.CheqNo.Text = "940701"
-            F.DetailDesc1.Text = Payee
-            Dim Boxes = Dialogs.Answering(Of Form)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+            ' The payee is the use's detail account, taken from the search.
+            F.txtRPID.Text = "9402"
+            Members.Invoke(F, "txtRPID_Validating", F.txtRPID, New System.ComponentModel.CancelEventArgs())
+            Assert.Empty(Searched(F, Payee))
+            Assert.Equal(Payee, F.DetailDesc1.Text)
+            Dim Boxes = Dialogs.Answering(Of Form)(Sub() F.TlbChapCheq.PerformClick(),
                 Sub(D)
                     If TypeOf D Is RP.FrmCheqPrint Then
                         Dim P = CType(D, RP.FrmCheqPrint)
@@ -468,7 +485,7 @@ Public Class RPJobsTests
             Dim F = CType(G, RP.frmRecPay_new)
             F.StrCheqDate.Text = "1405/10/20"
             F.ntxtPrice.Value = 1000
-            Dim Boxes = Dialogs.Answering(Of Form)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+            Dim Boxes = Dialogs.Answering(Of Form)(Sub() F.TlbChapCheq.PerformClick(),
                 Sub(D)
                     If TypeOf D Is RP.FrmCheqPrint Then
                         Dim P = CType(D, RP.FrmCheqPrint)

@@ -24,10 +24,9 @@ Public Class RPTests
                    Dialogs.Answering(Sub() F.outcall(2, 1))
                    F.StrCheqDate.Text = "1405/10/15"
                    F.ntxtPrice.Value = 12500000
-                   F.DetailDesc1.Text = "شرکت پارس فولاد"
                    F.CheqNo.Text = "778899"
                    F.Description.Text = "در وجه شرکت پارس فولاد"
-                   Dim Boxes = Dialogs.Answering(Of RP.FrmCheqPrint)(Sub() Members.Invoke(F, "TlbChapCheq_Click", F.TlbChapCheq, EventArgs.Empty),
+                   Dim Boxes = Dialogs.Answering(Of RP.FrmCheqPrint)(Sub() F.TlbChapCheq.PerformClick(),
                        Sub(P)
                            P.button1.PerformClick()
                            Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text = "cheque.mrt")
