@@ -283,7 +283,8 @@ Public Module Pub1
         Astant = 4
         mAsstant = 4
         A_AstAccIdent = 4
-        A_MoeinAccIdent = 4
+        ' frmAccTreeview writes a total account's code (its "T" node) at this level, a subsidiary's ("Ast") at A_AstAccIdent.
+        A_MoeinAccIdent = 3
         [معین] = 4
         [كل] = 3
         RPDesc = 5

@@ -68,4 +68,57 @@ Public Class RPJobs4Tests
         Pub1.rsConfig = New DataView(SQLLib.SelectX("Select * From Z_Config"))
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From RecPay Where DevID = 2 And CheqNo = 941001")))
     End Sub
+
+    ' The subsidiary ledger (from the trial balance's subsidiary tab) takes its first account from the account tree: the user opens the
+    ' box's drop-down, selects the cash account's node and presses Enter; the box holds its code (the tree wrote nothing for a subsidiary).
+    <Fact>
+    Public Sub SubsidiaryLedgerTakesItsFirstAccountFromTheAccountTree()
+        RPJobsTests.Seeded()
+        RPJobsTests.FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = 120000
+            F.Branch.SelectedIndex = 0
+            RPJobsTests.Row(F, 9401, "مشتري نقدي", 120000, "پيش دريافت")
+            Assert.Equal({".ثبت انجام شد"}, RPJobsTests.Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Dim Seen As New List(Of String)
+        Ui.Run(Sub()
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "مالي").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "تراز حسابها")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim O = CType(M.MdiChildren.Single, Mali.frmAccOverView)
+                       O.SDocDate.Text = Pub1.curDate : O.EDocDate.Text = Pub1.curDate
+                       Dialogs.Answering(Sub() O.C1DockingTab2.SelectedIndex = 1)
+                       Assert.Empty(Dialogs.Answering(Sub() O.cmdFieldRet.PerformClick()))
+                       Dim V = CType(Members.Field(O, "_AstView"), DevExpress.XtraGrid.Views.Grid.GridView)
+                       V.FocusedRowHandle = Enumerable.Range(0, V.RowCount).Single(Function(R) Convert.ToString(V.GetRowCellValue(R, "AccCode")) = "11301")
+                       Dialogs.Answering(Of RP.frmAccObservView)(Sub() O.BtnAstBook.PerformClick(),
+                           Sub(L)
+                               L.BeginInvoke(Sub()
+                                                 Try
+                                                     Seen.Add(Convert.ToString(L.FromAsstant.Value))
+                                                     Seen.AddRange(Dialogs.Answering(Of Sale.frmAccTreeview)(Sub() L.FromAsstant.Controls.OfType(Of Button).Single.PerformClick(),
+                                                         Sub(T)
+                                                             T.TreeView1.SelectedNode = T.TreeView1.Nodes.Find("Ast11101", True).Single
+                                                             Members.Invoke(T, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                             ' Enter set the result; the answer closes the dialog, as Mono ends its loop only on a later message.
+                                                             T.Close()
+                                                         End Sub))
+                                                     Seen.Add(Convert.ToString(L.FromAsstant.Value))
+                                                 Catch Ex As Exception
+                                                     Seen.Add(Ex.ToString)
+                                                 Finally
+                                                     L.Close()
+                                                 End Try
+                                             End Sub)
+                           End Sub)
+                   Finally
+                       M.Close()
+                   End Try
+               End Sub)
+        Assert.Equal({"11301", "11101"}, Seen)
+    End Sub
 End Class
