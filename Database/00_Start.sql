@@ -257,6 +257,7 @@ CREATE TABLE Good (
     BatchLife int NULL DEFAULT 0,
     Standard bit NULL,
     StdGoodCode nvarchar(30) NULL,
+    StdRate float NULL,
     CalculatePricingType smallint NULL,
     SourceID int NULL,
     DetailCode int NULL,

@@ -41,11 +41,29 @@ BEGIN
     RETURN (SELECT CatclassCode FROM GoodCategory WHERE CatCode = @CatCode)
 END
 GO
+-- Name of a goods category (GoodCategory is made by a later script).
+CREATE FUNCTION dbo.G_fnCatName (@CatCode int)
+RETURNS nvarchar(200)
+AS
+BEGIN
+    RETURN (SELECT CatName FROM GoodCategory WHERE CatCode = @CatCode)
+END
+GO
+-- A good with its group, category, detail account and feature values (GoodCompInfo), as frmGood reads them: the numbers and
+-- texts it shows without a null check come as 0 or '' where the good has none (goods imported from a sheet leave them empty).
 CREATE VIEW GoodV
 AS
-SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode,
-    gg.GCode, g.BatchFlag, ISNULL(g.BatchLife, 0) AS BatchLife, g.LatinCountUnit, g.LatinCountUnit2, g.SourceID, g.StandardFee, g.MinStock, g.MinStock2, d.DetailAccDesc,
-    ISNULL(ci.Spec8, N'0') AS Spec8, ci.Spec9, ci.Spec10
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, dbo.G_fnCatName(g.CatCode) AS CatName, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode,
+    ISNULL(g.Standard, 0) AS Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode,
+    gg.GCode, g.BatchFlag, ISNULL(g.BatchLife, 0) AS BatchLife, g.LatinCountUnit, g.LatinCountUnit2, g.SourceID, ISNULL(g.StandardFee, 0) AS StandardFee,
+    ISNULL(g.MinStock, 0) AS MinStock, ISNULL(g.MinStock2, 0) AS MinStock2, ISNULL(g.MinStock3, 0) AS MinStock3, ISNULL(g.OrderAmount, 0) AS OrderAmount, ISNULL(g.LeadTime, 0) AS LeadTime,
+    ISNULL(g.AvgFee, 0) AS AvgFee, ISNULL(g.SaleFee, 0) AS SaleFee, ISNULL(g.Fee2, 0) AS Fee2, ISNULL(g.Fee3, 0) AS Fee3, ISNULL(g.Fee4, 0) AS Fee4,
+    ISNULL(g.SaleArz, 0) AS SaleArz, ISNULL(g.Arz2, 0) AS Arz2, ISNULL(g.Arz3, 0) AS Arz3, ISNULL(g.Arz4, 0) AS Arz4, g.Dist1, g.Dist2, g.Dist3, g.Dist4,
+    ISNULL(g.PlaceDsc, N'') AS PlaceDsc, g.RName1, g.RName2, g.RName3, ISNULL(g.T1, N'') AS T1, ISNULL(g.T2, N'') AS T2, ISNULL(g.T3, N'') AS T3,
+    ISNULL(g.C1, 0) AS C1, ISNULL(g.C2, 0) AS C2, ISNULL(g.C3, 0) AS C3, g.StdGoodCode, ISNULL(g.StdRate, 1) AS StdRate, d.DetailAccDesc,
+    ci.Spec1, ci.Spec2, ci.Spec3, ci.Spec4, ci.Spec5, ci.Spec6, ci.Spec7, ISNULL(ci.Spec8, N'0') AS Spec8, ci.Spec9, ci.Spec10,
+    ci.Spec11, ci.Spec12, ci.Spec13, ci.Spec14, ci.Spec15, ci.OtherN1, ci.OtherN2, ci.OtherD1,
+    ci.OtherT1, ci.OtherT2, ci.OtherT3, ci.OtherT4, ci.OtherT5, ci.OtherT6, ci.OtherT7, ci.OtherT8
 FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID LEFT JOIN A_DetailAccIdent d ON d.DetailAccCode = g.DetailCode LEFT JOIN GoodCompInfo ci ON ci.GoodCode = g.GoodCode
 GO
 -- The parts of a delimited list, one row each.

@@ -145,7 +145,9 @@ Partial Friend Class frmGood
         End With
 
         dtrGoodCategory.Dispose()
-        ChangeContinues(cmbCatCode.SelectedValue, chkBound.CheckState)
+        ' By value, as the other callers pass it: ByRef wrote the category back into SelectedValue as text, which Mono's
+        ' ComboBox matches to no int code (the category was lost and the bound list asked for CatCode = nothing).
+        ChangeContinues((cmbCatCode.SelectedValue), chkBound.CheckState)
 
 #Region " Set Countunit "
         ' j is "" for the first unit list and "2" for the second, building CountUnit and

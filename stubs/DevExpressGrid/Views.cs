@@ -411,6 +411,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 int prev = focused; focused = value;
                 ShowFocus();
                 FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, focused));
+                FollowCurrency();
             }
         }
         public GridColumn FocusedColumn
@@ -756,6 +757,12 @@ namespace DevExpress.XtraGrid.Views.Base
             finally { showing = false; }
             GridControl.UpdateNavigator(focused, rows.Count);
         }
+        // The row focused moves the position of the data source's currency manager (a BindingSource's Current), as the grid does.
+        void FollowCurrency()
+        {
+            var g = GridControl; if (g?.DataSource == null || g.BindingContext == null || focused < 0 || focused >= rows.Count) return;
+            try { if (g.BindingContext[g.DataSource, g.DataMember] is CurrencyManager cm && rows[focused] < cm.Count && cm.Position != rows[focused]) cm.Position = rows[focused]; } catch (ArgumentException) { }
+        }
         internal void UiCurrentCell()
         {
             var t = Shown; if (t == null || showing || t.CurrentCell == null) return;
@@ -769,6 +776,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 int prev = focused; focused = r; SyncRow(prev); SyncRow(r);
                 FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, r));
                 GridControl.UpdateNavigator(focused, rows.Count);
+                FollowCurrency();
             }
         }
         internal bool UiBeginEdit(int r, int k)
