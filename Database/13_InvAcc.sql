@@ -42,8 +42,6 @@ SELECT * FROM Inventory
 GO
 IF COL_LENGTH('GoodGroup', 'PGId') IS NULL ALTER TABLE GoodGroup ADD PGId int NULL
 GO
-IF COL_LENGTH('Good', 'StdRate') IS NULL ALTER TABLE Good ADD StdRate float NULL
-GO
 INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (1, N'انبارها')
 GO
 INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (3, N'كاركنان')
@@ -785,6 +783,31 @@ CREATE PROCEDURE INA_spSTDSelfUpdate @FinancYear nvarchar(4)
 AS
 BEGIN
     EXEC INA_spSTDPrice @FinancYear, 0
+END
+GO
+-- Estimates at the moment of saving the fees of a receipt's/delivery's lines when its type asks for it (GoodRDType.momEstimationFlag,
+-- frmGoodInOut's save, before the voucher of a momentFlag type), by the estimate of frmGRDEst: each line still without price takes,
+-- for a type priced by its voucher (PricingType 1), its good's average fee (Good.AvgFee), otherwise its good's standard rate in force
+-- for the year with the material, wage and overhead shares (INA_StandardFee); a good with neither stays unpriced for the pricing run.
+CREATE PROCEDURE I_spFillGRDFee @idRD int
+AS
+BEGIN
+    DECLARE @PricingType smallint
+    SELECT @PricingType = ISNULL(t.PricingType, h.RDType) FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo WHERE h.idRD = @idRD
+    IF @PricingType = 1
+        UPDATE GoodRecDlv SET
+            Fee = (SELECT g.AvgFee FROM Good g WHERE g.GoodCode = GoodRecDlv.GoodCode),
+            Price = Amount * (SELECT g.AvgFee FROM Good g WHERE g.GoodCode = GoodRecDlv.GoodCode)
+        WHERE idRD = @idRD AND ISNULL(Price, 0) = 0 AND EXISTS (SELECT 1 FROM Good g WHERE g.GoodCode = GoodRecDlv.GoodCode AND g.AvgFee > 0)
+    ELSE
+        UPDATE GoodRecDlv SET
+            Fee = (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+            Price = Amount * (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+            MatPrice = Amount * (SELECT s.StdMatShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+            WagePrice = Amount * (SELECT s.StdWageShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
+            OverPrice = Amount * (SELECT s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode)
+        WHERE idRD = @idRD AND ISNULL(Price, 0) = 0
+            AND EXISTS (SELECT 1 FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode AND s.StdMatShare IS NOT NULL)
 END
 GO
 -- Issues the voucher of each receipt/delivery in #idrds (INA_spDocControlDocGenWithiDRD): on its own date (@DocDate Null) or on @DocDate;

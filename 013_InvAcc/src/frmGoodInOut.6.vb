@@ -31,6 +31,9 @@ Partial Public Class frmGoodInOut
             End If
 
             dcmTypeNo.DataSource = adcRecDlvTypeSource
+            ' Mono's ComboBox refills its items after the source's new position is set and drops its selection (two types or more):
+            ' the type in the source's position is selected again, as the list shows it.
+            dcmTypeNo.SelectedIndex = adcRecDlvTypeSource.Position
 
             mRecDlvType = dcmTypeNo.SelectedValue
             DcmTypeNoValid(mRecDlvType)
