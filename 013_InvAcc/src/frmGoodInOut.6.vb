@@ -31,16 +31,18 @@ Partial Public Class frmGoodInOut
             End If
 
             dcmTypeNo.DataSource = adcRecDlvTypeSource
-            ' Mono's combo takes no row of a list of two or more types here (SelectedIndex -1): the first one is chosen before it is read.
+            ' Mono's ComboBox refills its items after the source's new position is set and drops its selection (two types or more):
+            ' the type in the source's position is selected again, as the list shows it.
+            dcmTypeNo.SelectedIndex = adcRecDlvTypeSource.Position
+
+            mRecDlvType = dcmTypeNo.SelectedValue
+            DcmTypeNoValid(mRecDlvType)
+            txtTypeNo.Text = dcmTypeNo.SelectedValue
             If dcmTypeNo.SelectedIndex = -1 Then
                 adcRecDlvTypeSource.MoveFirst()
                 dcmTypeNo.SelectedValue = adcRecDlvTypeSource.Current("RecDlvType")
                 txtTypeNo.Text = dcmTypeNo.SelectedValue
             End If
-
-            mRecDlvType = dcmTypeNo.SelectedValue
-            DcmTypeNoValid(mRecDlvType)
-            txtTypeNo.Text = dcmTypeNo.SelectedValue
             Me.Cursor = Cursors.Default
 
 
