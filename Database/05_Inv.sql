@@ -296,3 +296,14 @@ WHERE D.FinancYear = @FinancYear AND (@RDType = -1 OR D.RDType = @RDType) AND (@
   AND (ISNULL(@FDate, 0) <= 0 OR H.RDDate >= @FDate) AND (ISNULL(@TDate, 0) <= 0 OR H.RDDate <= @TDate)
 )
 GO
+-- A good's code from its feature values (FrmGoodGen "تولید کد کالا براساس ویژگی ها", frmGood's new code): nothing in the suite keeps a code per
+-- feature value, so the code is the values themselves side by side, in the order passed; the callers check its length (18) and its duplicates.
+CREATE FUNCTION dbo.GoodCodeGen (@Spec1 nvarchar(100), @OtherT8 nvarchar(100), @Spec6 nvarchar(100), @Spec7 nvarchar(100), @Spec8 nvarchar(100),
+    @Spec9 nvarchar(100), @Spec10 nvarchar(100), @Spec15 nvarchar(100), @Spec14 nvarchar(100))
+RETURNS nvarchar(900)
+AS
+BEGIN
+    RETURN ISNULL(@Spec1, N'') + ISNULL(@OtherT8, N'') + ISNULL(@Spec6, N'') + ISNULL(@Spec7, N'') + ISNULL(@Spec8, N'') + ISNULL(@Spec9, N'') + ISNULL(@Spec10, N'')
+        + ISNULL(@Spec15, N'') + ISNULL(@Spec14, N'')
+END
+GO

@@ -45,7 +45,7 @@ CREATE VIEW GoodV
 AS
 SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode, g.Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode,
     gg.GCode, g.BatchFlag, ISNULL(g.BatchLife, 0) AS BatchLife, g.LatinCountUnit, g.LatinCountUnit2, g.SourceID, g.StandardFee, g.MinStock, g.MinStock2, d.DetailAccDesc,
-    ISNULL(ci.Spec8, N'0') AS Spec8, ci.Spec9, ci.Spec10
+    ISNULL(ci.Spec8, N'0') AS Spec8, ci.Spec9, ci.Spec10, ci.OtherT3
 FROM Good g LEFT JOIN GoodGroup gg ON gg.GID = g.GID LEFT JOIN A_DetailAccIdent d ON d.DetailAccCode = g.DetailCode LEFT JOIN GoodCompInfo ci ON ci.GoodCode = g.GoodCode
 GO
 -- The parts of a delimited list, one row each.

@@ -27,7 +27,8 @@ Public Class FrmGoodGen
 
   
 
-    Private Sub cmbCatCode_TextChanged(sender As Object, e As EventArgs) Handles cmbCatCode.TextChanged
+    ' The list's text changes only with its choice (a drop-down list; Mono raises no TextChanged for a choice).
+    Private Sub cmbCatCode_TextChanged(sender As Object, e As EventArgs) Handles cmbCatCode.SelectedIndexChanged
         'تنظیم ویژگی های درخواست شده براي طبقه کالا ارسالي از کاربر  ، فلگ زده شده است
 
         If cmbCatCode.SelectedIndex > -1 Then
