@@ -1,0 +1,92 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+
+' 005_Inv (ribbon "انبار"): good codes made from the features of a category; codes 9179 and goods QZ... are this file's own.
+Public Class InvSaleJobs5Tests
+    ' A control the screen keeps in a WithEvents field (reached late-bound).
+    Private Shared Function C(ByVal F As Object, ByVal Name As String) As Object
+        Return Members.Field(F, "_" & Name)
+    End Function
+
+    Private Shared Function Rows(ByVal Sql As String) As String()
+        Dim T As DataTable = Nothing
+        Ui.Run(Sub() T = SQLLib.SelectX(Sql))
+        Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
+    End Function
+
+    ' Clicks a tree node where the user clicks it.
+    Private Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode)
+        Members.Invoke(T, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, N.Bounds.X + N.Bounds.Width \ 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+    End Sub
+
+    ' A good of category 9179 with its features: Spec1..15 as given, size Spec9 and colour Spec10.
+    Private Shared Function Good(ByVal Code As String, ByVal Size As String, ByVal Colour As String, ByVal Bar As String, Optional ByVal Season As String = "تابستان") As String
+        Return " Insert Into Good (GoodCode, GoodName, CatCode, GID, CountUnit) Select N'" & Code & "', N'پيراهن', 9179, GID, N'عدد' From GoodGroup Where GCode = N'9179'" &
+               " Insert Into GoodCompInfo (GoodCode, Spec1, Spec2, Spec3, Spec4, Spec5, Spec6, Spec7, Spec8, Spec9, Spec10, Spec11, Spec12, Spec13, Spec14, Spec15, OtherT3)" &
+               " Values (N'" & Code & "', N'QZ', N'نخي', N'گرد', N'كوتاه', N'" & Season & "', N'M1', N'A', N'B', N'" & Size & "', N'" & Colour & "', N'ساده', N'ماشيني', N'دار', N'0001', N'2026', N'" & Bar & "')"
+    End Function
+
+    ' Good codes from features (FrmGoodGen): a category and its group (picked in the groups tree) and two sizes by three colours give
+    ' six codes (two seasons for one good are refused); the analysis numbers their barcodes after the category's last, marks the codes that stand already and the one too short
+    ' (a colour of one letter), and the save adds the two new goods with their features and barcodes.
+    <Fact>
+    Public Sub GoodCodesMadeFromTwoSizesAndThreeColoursAddTheNewGoods()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode Like N'QZ%' Delete From Good Where GoodCode Like N'QZ%'" &
+                                   " Delete From GoodGroup Where GCode = N'9179' Delete From GoodCategory Where CatCode = 9179" &
+                                   " Insert Into GoodCategory (CatCode, CatName, CatType, SpecFlag, SpecD1, SpecD2, SpecD3, SpecD4, SpecD5, SpecD6, SpecD7, SpecD8, SpecD9, SpecD10, SpecD11, SpecD12, SpecD13, SpecD14, SpecD15)" &
+                                   " Values (9179, N'پوشاك', 1, 1, N'مدل', N'جنس', N'يقه', N'آستين', N'فصل', N'برند', N'كيفيت', N'بسته', N'سايز', N'رنگ', N'طرح', N'دوخت', N'جيب', N'سري', N'سال')" &
+                                   " Insert Into GoodGroup (GCode, GName, CatType) Values (N'9179', N'پيراهن آزمون', 1)" &
+                                   Good("QZM1AB380120260001", "38", "01", "6269179000001") & Good("QZM1AB400220260001", "40", "02", "6269179000002") &
+                                   Good("QZM1AB40320260001", "40", "3", "6269179000003", "زمستان"))
+               End Sub)
+        Dim Gid = CInt(Rows("Select GID From GoodGroup Where GCode = N'9179'")(0))
+        MainTests.FromRibbon("انبار", "تولید کد کالا براساس ویژگی ها",
+                             Sub(F)
+                                 C(F, "cmbCatCode").SelectedValue = 9179
+                                 Assert.Equal("سايز", C(F, "_SpecDesc_9").Text)
+                                 ' F2 on the group box: the groups tree, where the category's group is picked
+                                 Dim Failed As Exception = Nothing
+                                 Dialogs.Answering(Of frmGrpGoodTree)(Sub() Members.Invoke(C(F, "GrpCode"), "OnKeyDown", New KeyEventArgs(Keys.F2)),
+                                     Sub(T) T.BeginInvoke(Sub()
+                                                              Try
+                                                                  Clicked(T.TreeView1, T.TreeView1.Nodes(0))
+                                                                  T.TreeView1.Nodes(0).Expand()
+                                                                  Clicked(T.TreeView1, T.TreeView1.Nodes(0).Nodes("R" & Gid))
+                                                                  T.Command1.PerformClick()
+                                                              Catch Ex As Exception
+                                                                  Failed = Ex
+                                                              Finally
+                                                                  If T.Visible Then T.Close()
+                                                              End Try
+                                                          End Sub))
+                                 If Failed IsNot Nothing Then Throw Failed
+                                 Assert.Equal("9179 پيراهن آزمون", C(F, "GrpCode").Text & " " & C(F, "GrpName").Text)
+                                 C(F, "GoodName").Text = "پيراهن مردانه" : C(F, "_dcmCountunit_1").Text = "عدد" : C(F, "Ratio").Text = "1" : C(F, "txtBarCode").Text = ""
+                                 Dim Values = {"QZ", "نخي", "گرد", "كوتاه", "تابستان", "M1", "A", "B", "38, 40", "01, 02, 3", "ساده", "ماشيني", "دار", "0001", "2026"}
+                                 For I = 1 To 15
+                                     C(F, "_dcmSpec_" & I).EditValue = Values(I - 1)
+                                 Next
+                                 ' two seasons picked for one good: the box is not left
+                                 Dim Season = C(F, "_dcmSpec_5"), Leaving As New System.ComponentModel.CancelEventArgs
+                                 Season.EditValue = "تابستان, زمستان"
+                                 Members.Invoke(Season, "OnValidating", Leaving)
+                                 Assert.True(Leaving.Cancel)
+                                 Assert.Equal("فقط یک مقدار انتخاب گردد", Season.ErrorText)
+                                 Season.EditValue = "تابستان"
+                                 Assert.Equal({"ساخت کد کالاها با موفقیت انجام شد و به لیست منتقل گردید ابتدا عملیات آنالیز و سپس ثبت گردد"}, Dialogs.Answering(Sub() C(F, "CmdNewGoodCode").PerformClick()))
+                                 Dim V = C(F, "VGood")
+                                 Dim Listed = Function() Enumerable.Range(0, V.RowCount).Select(Function(I) V.GetRowCellValue(I, "GoodCode") & " " & V.GetRowCellValue(I, "OtherT3") & " " & Tools.NullCheck(V.GetRowCellValue(I, "batchFlag"), "-")).ToArray
+                                 Assert.Equal({"QZM1AB380120260001  False", "QZM1AB380220260001  False", "QZM1AB38320260001  False", "QZM1AB400120260001  False", "QZM1AB400220260001  False", "QZM1AB40320260001  False"}, Listed())
+                                 Assert.Equal({"آنالیز با موفقیت انجام شد به ردیف های رنگی توجه شود"}, Dialogs.Answering(Sub() C(F, "CmdAnalyze").PerformClick()))
+                                 Assert.Equal({"QZM1AB380120260001 6269179000004 -", "QZM1AB380220260001 6269179000005 True", "QZM1AB38320260001 6269179000006 False",
+                                               "QZM1AB400120260001 6269179000007 True", "QZM1AB400220260001 6269179000008 -", "QZM1AB40320260001 6269179000009 -"}, Listed())
+                                 Assert.Equal({" تعداد 2 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                             End Sub)
+        Assert.Equal({"QZM1AB380220260001 پيراهن مردانه 9179 " & Gid & " عدد 38 02 6269179000005", "QZM1AB400120260001 پيراهن مردانه 9179 " & Gid & " عدد 40 01 6269179000007"},
+                     Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
+                          " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن مردانه' Order By G.GoodCode"))
+    End Sub
+End Class
