@@ -27,11 +27,8 @@ Public Class InvSaleJobs5Tests
                " Values (N'" & Code & "', N'QZ', N'نخي', N'گرد', N'كوتاه', N'" & Season & "', N'M1', N'A', N'B', N'" & Size & "', N'" & Colour & "', N'ساده', N'ماشيني', N'دار', N'0001', N'2026', N'" & Bar & "')"
     End Function
 
-    ' Good codes from features (FrmGoodGen): a category and its group (picked in the groups tree) and two sizes by three colours give
-    ' six codes (two seasons for one good are refused); the analysis numbers their barcodes after the category's last, marks the codes that stand already and the one too short
-    ' (a colour of one letter), and the save adds the two new goods with their features and barcodes.
-    <Fact>
-    Public Sub GoodCodesMadeFromTwoSizesAndThreeColoursAddTheNewGoods()
+    ' Category 9179 (clothes, its 15 features captioned as no screen sets them), its group, and three goods of it; returns the group's id.
+    Private Shared Function Clothes() As Integer
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode Like N'QZ%' Delete From Good Where GoodCode Like N'QZ%'" &
@@ -42,28 +39,40 @@ Public Class InvSaleJobs5Tests
                                    Good("QZM1AB380120260001", "38", "01", "6269179000001") & Good("QZM1AB400220260001", "40", "02", "6269179000002") &
                                    Good("QZM1AB40320260001", "40", "3", "6269179000003", "زمستان"))
                End Sub)
-        Dim Gid = CInt(Rows("Select GID From GoodGroup Where GCode = N'9179'")(0))
+        Return CInt(Rows("Select GID From GoodGroup Where GCode = N'9179'")(0))
+    End Function
+
+    ' F2 on the group box opens the groups tree, where group Gid is picked.
+    Private Shared Sub GroupPicked(ByVal F As Form, ByVal Gid As Integer)
+        Dim Failed As Exception = Nothing
+        Dialogs.Answering(Of frmGrpGoodTree)(Sub() Members.Invoke(C(F, "GrpCode"), "OnKeyDown", New KeyEventArgs(Keys.F2)),
+            Sub(T) T.BeginInvoke(Sub()
+                                     Try
+                                         Clicked(T.TreeView1, T.TreeView1.Nodes(0))
+                                         T.TreeView1.Nodes(0).Expand()
+                                         Clicked(T.TreeView1, T.TreeView1.Nodes(0).Nodes("R" & Gid))
+                                         T.Command1.PerformClick()
+                                     Catch Ex As Exception
+                                         Failed = Ex
+                                     Finally
+                                         If T.Visible Then T.Close()
+                                     End Try
+                                 End Sub))
+        If Failed IsNot Nothing Then Throw Failed
+        Assert.Equal("9179 پيراهن آزمون", C(F, "GrpCode").Text & " " & C(F, "GrpName").Text)
+    End Sub
+
+    ' Good codes from features (FrmGoodGen): a category and its group (picked in the groups tree) and two sizes by three colours give
+    ' six codes (two seasons for one good are refused); the analysis numbers their barcodes after the category's last, marks the codes that stand already and the one too short
+    ' (a colour of one letter), and the save adds the two new goods with their features and barcodes.
+    <Fact>
+    Public Sub GoodCodesMadeFromTwoSizesAndThreeColoursAddTheNewGoods()
+        Dim Gid = Clothes()
         MainTests.FromRibbon("انبار", "تولید کد کالا براساس ویژگی ها",
                              Sub(F)
                                  C(F, "cmbCatCode").SelectedValue = 9179
                                  Assert.Equal("سايز", C(F, "_SpecDesc_9").Text)
-                                 ' F2 on the group box: the groups tree, where the category's group is picked
-                                 Dim Failed As Exception = Nothing
-                                 Dialogs.Answering(Of frmGrpGoodTree)(Sub() Members.Invoke(C(F, "GrpCode"), "OnKeyDown", New KeyEventArgs(Keys.F2)),
-                                     Sub(T) T.BeginInvoke(Sub()
-                                                              Try
-                                                                  Clicked(T.TreeView1, T.TreeView1.Nodes(0))
-                                                                  T.TreeView1.Nodes(0).Expand()
-                                                                  Clicked(T.TreeView1, T.TreeView1.Nodes(0).Nodes("R" & Gid))
-                                                                  T.Command1.PerformClick()
-                                                              Catch Ex As Exception
-                                                                  Failed = Ex
-                                                              Finally
-                                                                  If T.Visible Then T.Close()
-                                                              End Try
-                                                          End Sub))
-                                 If Failed IsNot Nothing Then Throw Failed
-                                 Assert.Equal("9179 پيراهن آزمون", C(F, "GrpCode").Text & " " & C(F, "GrpName").Text)
+                                 GroupPicked(F, Gid)
                                  C(F, "GoodName").Text = "پيراهن مردانه" : C(F, "_dcmCountunit_1").Text = "عدد" : C(F, "Ratio").Text = "1" : C(F, "txtBarCode").Text = ""
                                  Dim Values = {"QZ", "نخي", "گرد", "كوتاه", "تابستان", "M1", "A", "B", "38, 40", "01, 02, 3", "ساده", "ماشيني", "دار", "0001", "2026"}
                                  For I = 1 To 15
@@ -88,5 +97,49 @@ Public Class InvSaleJobs5Tests
         Assert.Equal({"QZM1AB380220260001 پيراهن مردانه 9179 " & Gid & " عدد 38 02 6269179000005", "QZM1AB400120260001 پيراهن مردانه 9179 " & Gid & " عدد 40 01 6269179000007"},
                      Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
                           " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن مردانه' Order By G.GoodCode"))
+    End Sub
+
+    ' A goods list loaded from a sheet (FrmGoodGen's Excel load, its columns named by the import mapping GoodImport, which no
+    ' screen keeps): the analysis marks the code that stands already and numbers the barcodes, and the save adds the new good.
+    <Fact>
+    Public Sub GoodsListLoadedFromASheetAddsTheGoodNotYetDefined()
+        Dim Gid = Clothes()
+        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "i17-goods.xlsx")
+        Ui.Run(Sub()
+                   SQLLib.ExecuteX("Delete From GoodImport" &
+                                   " Insert Into GoodImport (RowNo, C1, C2, C3, C4, C5, C6, C7, C8) Values (0, N'GoodCode', N'GoodName', N'CountUnit', N'UnitsRatio', N'CatCode', N'Spec9', N'Spec10', N'OtherT3')" &
+                                   " Insert Into GoodImport (RowNo, C1, C2, C3, C4, C5, C6, C7, C8) Values (1, N'كد كالا', N'شرح كالا', N'واحد', N'نسبت', N'طبقه', N'سايز', N'رنگ', N'باركد')")
+                   Dim X As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic With {.FixedRows = 0, .FixedCols = 0, .Rows = 3, .Cols = 8}
+                   Dim Cells = {({"كد كالا", "شرح كالا", "واحد", "نسبت", "طبقه", "سايز", "رنگ", "باركد"}),
+                                ({"QZM1AB380120260001", "پيراهن كتان", "عدد", "1", "9179", "38", "01", ""}), ({"QZM1AB420120260001", "پيراهن كتان", "عدد", "1", "9179", "42", "01", ""})}
+                   For R = 0 To 2
+                       For K = 0 To 7
+                           X.set_TextMatrix(R, K, Cells(R)(K))
+                       Next
+                   Next
+                   X.SaveExcel(Sheet)
+               End Sub)
+        MainTests.FromRibbon("انبار", "تولید کد کالا براساس ویژگی ها",
+                             Sub(F)
+                                 C(F, "cmbCatCode").SelectedValue = 9179
+                                 GroupPicked(F, Gid)
+                                 C(F, "txtBarCode").Text = ""
+                                 Dim Dlg As FileDialog = C(F, "OpenFileDialogExcel")
+                                 Assert.Contains("آیا انتقال شروع شود", String.Join("|", Dialogs.Answering(Of Form)(Sub() C(F, "CmdLoadExcel").PerformClick(),
+                                     Sub(D)
+                                         CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = Sheet
+                                         CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                     End Sub)))
+                                 Dim V = C(F, "VGood")
+                                 Dim Listed = Function() Enumerable.Range(0, V.RowCount).Select(Function(I) V.GetRowCellValue(I, "GoodCode") & " " & V.GetRowCellValue(I, "Spec9") & " " & V.GetRowCellValue(I, "OtherT3") & " " & Tools.NullCheck(V.GetRowCellValue(I, "batchFlag"), "-")).ToArray
+                                 Assert.Equal({"QZM1AB380120260001 38  -", "QZM1AB420120260001 42  -"}, Listed())
+                                 Assert.Equal({"آنالیز با موفقیت انجام شد به ردیف های رنگی توجه شود"}, Dialogs.Answering(Sub() C(F, "CmdAnalyze").PerformClick()))
+                                 Assert.Equal({"QZM1AB380120260001 38 6269179000004 -", "QZM1AB420120260001 42 6269179000005 True"}, Listed())
+                                 Assert.Equal({" تعداد 1 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                             End Sub)
+        Assert.Equal({"QZM1AB420120260001 پيراهن كتان 9179 " & Gid & " عدد 42 01 6269179000005"},
+                     Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
+                          " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن كتان'"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodImport"))
     End Sub
 End Class
