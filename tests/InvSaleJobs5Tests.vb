@@ -24,7 +24,7 @@ Public Class InvSaleJobs5Tests
     Private Shared Function Good(ByVal Code As String, ByVal Size As String, ByVal Colour As String, ByVal Bar As String, Optional ByVal Season As String = "تابستان") As String
         Return " Insert Into Good (GoodCode, GoodName, CatCode, GID, CountUnit) Select N'" & Code & "', N'پيراهن', 9179, GID, N'عدد' From GoodGroup Where GCode = N'9179'" &
                " Insert Into GoodCompInfo (GoodCode, Spec1, Spec2, Spec3, Spec4, Spec5, Spec6, Spec7, Spec8, Spec9, Spec10, Spec11, Spec12, Spec13, Spec14, Spec15, OtherT3)" &
-               " Values (N'" & Code & "', N'QZ', N'نخي', N'گرد', N'كوتاه', N'" & Season & "', N'M1', N'A', N'B', N'" & Size & "', N'" & Colour & "', N'ساده', N'ماشيني', N'دار', N'0001', N'2026', N'" & Bar & "')"
+               " Values (N'" & Code & "', N'QZ', N'نخي', N'گرد', N'كوتاه', N'" & Season & "', N'M1', N'A', N'6', N'" & Size & "', N'" & Colour & "', N'ساده', N'ماشيني', N'دار', N'0001', N'2026', N'" & Bar & "')"
     End Function
 
     ' Category 9179 (clothes, its 15 features captioned as no screen sets them), its group, and three goods of it; returns the group's id.
@@ -36,8 +36,8 @@ Public Class InvSaleJobs5Tests
                                    " Insert Into GoodCategory (CatCode, CatName, CatType, SpecFlag, SpecD1, SpecD2, SpecD3, SpecD4, SpecD5, SpecD6, SpecD7, SpecD8, SpecD9, SpecD10, SpecD11, SpecD12, SpecD13, SpecD14, SpecD15)" &
                                    " Values (9179, N'پوشاك', 1, 1, N'مدل', N'جنس', N'يقه', N'آستين', N'فصل', N'برند', N'كيفيت', N'بسته', N'سايز', N'رنگ', N'طرح', N'دوخت', N'جيب', N'سري', N'سال')" &
                                    " Insert Into GoodGroup (GCode, GName, CatType) Values (N'9179', N'پيراهن آزمون', 1)" &
-                                   Good("QZM1AB380120260001", "38", "01", "6269179000001") & Good("QZM1AB400220260001", "40", "02", "6269179000002") &
-                                   Good("QZM1AB40320260001", "40", "3", "6269179000003", "زمستان"))
+                                   Good("QZM1A6380120260001", "38", "01", "6269179000001") & Good("QZM1A6400220260001", "40", "02", "6269179000002") &
+                                   Good("QZM1A640320260001", "40", "3", "6269179000003", "زمستان"))
                End Sub)
         Return CInt(Rows("Select GID From GoodGroup Where GCode = N'9179'")(0))
     End Function
@@ -74,7 +74,7 @@ Public Class InvSaleJobs5Tests
                                  Assert.Equal("سايز", C(F, "_SpecDesc_9").Text)
                                  GroupPicked(F, Gid)
                                  C(F, "GoodName").Text = "پيراهن مردانه" : C(F, "_dcmCountunit_1").Text = "عدد" : C(F, "Ratio").Text = "1" : C(F, "txtBarCode").Text = ""
-                                 Dim Values = {"QZ", "نخي", "گرد", "كوتاه", "تابستان", "M1", "A", "B", "38, 40", "01, 02, 3", "ساده", "ماشيني", "دار", "0001", "2026"}
+                                 Dim Values = {"QZ", "نخي", "گرد", "كوتاه", "تابستان", "M1", "A", "6", "38, 40", "01, 02, 3", "ساده", "ماشيني", "دار", "0001", "2026"}
                                  For I = 1 To 15
                                      C(F, "_dcmSpec_" & I).EditValue = Values(I - 1)
                                  Next
@@ -88,13 +88,13 @@ Public Class InvSaleJobs5Tests
                                  Assert.Equal({"ساخت کد کالاها با موفقیت انجام شد و به لیست منتقل گردید ابتدا عملیات آنالیز و سپس ثبت گردد"}, Dialogs.Answering(Sub() C(F, "CmdNewGoodCode").PerformClick()))
                                  Dim V = C(F, "VGood")
                                  Dim Listed = Function() Enumerable.Range(0, V.RowCount).Select(Function(I) V.GetRowCellValue(I, "GoodCode") & " " & V.GetRowCellValue(I, "OtherT3") & " " & Tools.NullCheck(V.GetRowCellValue(I, "batchFlag"), "-")).ToArray
-                                 Assert.Equal({"QZM1AB380120260001  False", "QZM1AB380220260001  False", "QZM1AB38320260001  False", "QZM1AB400120260001  False", "QZM1AB400220260001  False", "QZM1AB40320260001  False"}, Listed())
+                                 Assert.Equal({"QZM1A6380120260001  False", "QZM1A6380220260001  False", "QZM1A638320260001  False", "QZM1A6400120260001  False", "QZM1A6400220260001  False", "QZM1A640320260001  False"}, Listed())
                                  Assert.Equal({"آنالیز با موفقیت انجام شد به ردیف های رنگی توجه شود"}, Dialogs.Answering(Sub() C(F, "CmdAnalyze").PerformClick()))
-                                 Assert.Equal({"QZM1AB380120260001 6269179000004 -", "QZM1AB380220260001 6269179000005 True", "QZM1AB38320260001 6269179000006 False",
-                                               "QZM1AB400120260001 6269179000007 True", "QZM1AB400220260001 6269179000008 -", "QZM1AB40320260001 6269179000009 -"}, Listed())
+                                 Assert.Equal({"QZM1A6380120260001 6269179000004 -", "QZM1A6380220260001 6269179000005 True", "QZM1A638320260001 6269179000006 False",
+                                               "QZM1A6400120260001 6269179000007 True", "QZM1A6400220260001 6269179000008 -", "QZM1A640320260001 6269179000009 -"}, Listed())
                                  Assert.Equal({" تعداد 2 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
                              End Sub)
-        Assert.Equal({"QZM1AB380220260001 پيراهن مردانه 9179 " & Gid & " عدد 38 02 6269179000005", "QZM1AB400120260001 پيراهن مردانه 9179 " & Gid & " عدد 40 01 6269179000007"},
+        Assert.Equal({"QZM1A6380220260001 پيراهن مردانه 9179 " & Gid & " عدد 38 02 6269179000005", "QZM1A6400120260001 پيراهن مردانه 9179 " & Gid & " عدد 40 01 6269179000007"},
                      Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
                           " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن مردانه' Order By G.GoodCode"))
     End Sub
@@ -111,7 +111,7 @@ Public Class InvSaleJobs5Tests
                                    " Insert Into GoodImport (RowNo, C1, C2, C3, C4, C5, C6, C7, C8) Values (1, N'كد كالا', N'شرح كالا', N'واحد', N'نسبت', N'طبقه', N'سايز', N'رنگ', N'باركد')")
                    Dim X As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic With {.FixedRows = 0, .FixedCols = 0, .Rows = 3, .Cols = 8}
                    Dim Cells = {({"كد كالا", "شرح كالا", "واحد", "نسبت", "طبقه", "سايز", "رنگ", "باركد"}),
-                                ({"QZM1AB380120260001", "پيراهن كتان", "عدد", "1", "9179", "38", "01", ""}), ({"QZM1AB420120260001", "پيراهن كتان", "عدد", "1", "9179", "42", "01", ""})}
+                                ({"QZM1A6380120260001", "پيراهن كتان", "عدد", "1", "9179", "38", "01", ""}), ({"QZM1A6420120260001", "پيراهن كتان", "عدد", "1", "9179", "42", "01", ""})}
                    For R = 0 To 2
                        For K = 0 To 7
                            X.set_TextMatrix(R, K, Cells(R)(K))
@@ -132,14 +132,58 @@ Public Class InvSaleJobs5Tests
                                      End Sub)))
                                  Dim V = C(F, "VGood")
                                  Dim Listed = Function() Enumerable.Range(0, V.RowCount).Select(Function(I) V.GetRowCellValue(I, "GoodCode") & " " & V.GetRowCellValue(I, "Spec9") & " " & V.GetRowCellValue(I, "OtherT3") & " " & Tools.NullCheck(V.GetRowCellValue(I, "batchFlag"), "-")).ToArray
-                                 Assert.Equal({"QZM1AB380120260001 38  -", "QZM1AB420120260001 42  -"}, Listed())
+                                 Assert.Equal({"QZM1A6380120260001 38  -", "QZM1A6420120260001 42  -"}, Listed())
                                  Assert.Equal({"آنالیز با موفقیت انجام شد به ردیف های رنگی توجه شود"}, Dialogs.Answering(Sub() C(F, "CmdAnalyze").PerformClick()))
-                                 Assert.Equal({"QZM1AB380120260001 38 6269179000004 -", "QZM1AB420120260001 42 6269179000005 True"}, Listed())
+                                 Assert.Equal({"QZM1A6380120260001 38 6269179000004 -", "QZM1A6420120260001 42 6269179000005 True"}, Listed())
                                  Assert.Equal({" تعداد 1 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
                              End Sub)
-        Assert.Equal({"QZM1AB420120260001 پيراهن كتان 9179 " & Gid & " عدد 42 01 6269179000005"},
+        Assert.Equal({"QZM1A6420120260001 پيراهن كتان 9179 " & Gid & " عدد 42 01 6269179000005"},
                      Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
                           " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن كتان'"))
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodImport"))
+    End Sub
+
+    ' Supply sources (frmFormula): Delete on a source's row, once confirmed, removes it from the grid and the table.
+    <Fact>
+    Public Sub FormulaSourceIsDeletedWithTheDeleteKey()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Delete From I_GoodSource Where ID = 9179 Insert Into I_GoodSource (ID, description, PreparWeek, cof) Values (9179, N'منبع حذفي', 2, 1)")
+               End Sub)
+        MainTests.FromRibbon("انبار", "تغييرات در فرمول",
+                             Sub(F)
+                                 Dim G = C(F, "fg_I_GoodSource")
+                                 Dim Ids = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(R) CStr(G.get_TextMatrix(R, 6))).ToList
+                                 G.Select(Ids().IndexOf("9179") + 1, 1)
+                                 Assert.Equal({"اين سطر حذف شود؟  "}, InvSaleJobsTests.Confirming(Sub() Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))))
+                                 Assert.DoesNotContain("9179", Ids())
+                             End Sub)
+        Assert.Empty(Rows("Select ID From I_GoodSource Where ID = 9179"))
+    End Sub
+
+    ' Batches (frmBatch): a batch found by its good and number is deleted once confirmed; the barcode panel lists the goods
+    ' (with a picture) of a chosen group, each with its code drawn as a barcode.
+    <Fact>
+    Public Sub BatchIsDeletedAndTheBarcodePanelListsTheGroupsGoods()
+        Dim Gid = Clothes()
+        Ui.Run(Sub()
+                   SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'" &
+                                   " Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc) Values (N'" & Pub1.objYear.Financyear & "', N'QZM1A6380120260001', 9179, N'سري پاييز')" &
+                                   " Insert Into GoodPicture (GoodCode, PicData) Values (N'QZM1A6380120260001', 0x89504E47)")
+               End Sub)
+        MainTests.FromRibbon("انبار", "تعريف سري ساخت",
+                             Sub(F)
+                                 C(F, "GoodCode").Text = "QZM1A6380120260001" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
+                                 C(F, "BatchNo").Text = "9179" : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
+                                 Assert.Equal("سري پاييز", C(F, "BatchDsc").Text)
+                                 Assert.Equal({"آيا مطمئن هستيد؟"}, InvSaleJobsTests.Confirming(Sub() C(F, "cmdDel").PerformClick()))
+                                 Assert.Empty(Rows("Select BatchNo From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'"))
+                                 C(F, "ChkBarcode").Checked = True
+                                 C(F, "chkProvider").EditValue = CStr(Gid)
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "CmdBarcodeRet").PerformClick()))
+                                 Dim V = C(F, "GV")
+                                 Assert.Equal({"QZM1A6380120260001 38 01"}, Enumerable.Range(0, V.RowCount).Select(Function(I) V.GetRowCellValue(I, "GoodCode") & " " & V.GetRowCellValue(I, "Spec9") & " " & V.GetRowCellValue(I, "Spec10")).ToArray)
+                                 Assert.IsType(Of Bitmap)(V.GetRowCellValue(0, "BarCode"))
+                             End Sub)
     End Sub
 End Class
