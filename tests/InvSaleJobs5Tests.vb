@@ -64,7 +64,7 @@ Public Class InvSaleJobs5Tests
 
     ' Good codes from features (FrmGoodGen): a category and its group (picked in the groups tree) and two sizes by three colours give
     ' six codes (two seasons for one good are refused); the analysis numbers their barcodes after the category's last, marks the codes that stand already and the one too short
-    ' (a colour of one letter), and the save adds the two new goods with their features and barcodes.
+    ' (a colour of one letter), and the save adds the two new goods with their features and barcodes; exit closes the screen.
     <Fact>
     Public Sub GoodCodesMadeFromTwoSizesAndThreeColoursAddTheNewGoods()
         Dim Gid = Clothes()
@@ -93,6 +93,8 @@ Public Class InvSaleJobs5Tests
                                  Assert.Equal({"QZM1A6380120260001 6269179000004 -", "QZM1A6380220260001 6269179000005 True", "QZM1A638320260001 6269179000006 False",
                                                "QZM1A6400120260001 6269179000007 True", "QZM1A6400220260001 6269179000008 -", "QZM1A640320260001 6269179000009 -"}, Listed())
                                  Assert.Equal({" تعداد 2 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 C(F, "cmdExit").PerformClick()
+                                 Assert.True(F.IsDisposed)
                              End Sub)
         Assert.Equal({"QZM1A6380220260001 پيراهن مردانه 9179 " & Gid & " عدد 38 02 6269179000005", "QZM1A6400120260001 پيراهن مردانه 9179 " & Gid & " عدد 40 01 6269179000007"},
                      Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &

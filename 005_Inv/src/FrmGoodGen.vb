@@ -617,6 +617,10 @@ Err_btnImport_Click:
         End If
     End Sub
 
+    Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
+        Me.Close()
+    End Sub
+
     Private Sub CmdExportExcel_Click(sender As Object, e As EventArgs) Handles ExpExcel.Click
         Dim dlgSave As SaveFileDialog = New SaveFileDialog()
         Dim filePath As String = ""
