@@ -1404,7 +1404,8 @@ class Engine
     {
         if (tranCount > 0) { tranCount = 0; try { Exec("ROLLBACK"); } catch { } }
         var temps = new List<string>();
-        using (var c = cn.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table'"; using var r = c.ExecuteReader(); while (r.Read()) temps.Add(r.GetString(0)); }
+        // SQLite's own temp.sqlite_sequence (made by the first #table with IDENTITY) can't be dropped; its rows go with their tables.
+        using (var c = cn.CreateCommand()) { c.CommandText = "SELECT name FROM sqlite_temp_master WHERE type = 'table' AND substr(name, 1, 7) <> 'sqlite_'"; using var r = c.ExecuteReader(); while (r.Read()) temps.Add(r.GetString(0)); }
         foreach (var n in temps) Exec($"DROP TABLE IF EXISTS temp.{Translator.Quote(n)}");
         noCount = false;
         if (!DbName.Equals(loginDb, StringComparison.OrdinalIgnoreCase)) Open(loginDb);
