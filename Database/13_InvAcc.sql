@@ -832,6 +832,18 @@ BEGIN
     END
 END
 GO
+-- Issues at the moment of saving the voucher of a receipt/delivery whose type asks for it (GoodRDType.momentFlag, frmGoodInOut's save):
+-- the warehouse voucher of frmDocControl (INA_spDocControlDocGenWithiDRD) on the document's own date; a refusal (a line not priced,
+-- a category without accounts) reaches the save, which then keeps nothing.
+CREATE PROCEDURE GRD_CreateAutoDoc @idRD int, @sysCode smallint, @userCode int
+AS
+BEGIN
+    DECLARE @FinancYear nvarchar(4), @R int
+    SELECT @FinancYear = FinancYear FROM GoodRecDlvH WHERE idRD = @idRD
+    EXEC @R = INA_spDocControlDocGenWithiDRD @FinancYear, 1, NULL, @sysCode, @userCode, @idRD
+    RETURN @R
+END
+GO
 -- A good's state in each warehouse it moved in (frmGoodStock): the year's opening (year-transfer receipts, class 6), receipts, returns
 -- from deliveries, deliveries, returns of receipts, the stock they leave, last year's receipts and deliveries, the last stocktaking's
 -- count, and the good's unit, placement and order points. Requests, part number, grade, DIN and mark have no column to come from.

@@ -56,10 +56,12 @@ Public Class InvAccJobs4Tests
         Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From GoodPicture Where GoodCode = N'9411'")))
     End Sub
 
-    ' A new voucher of warehouse 1 of the type TypeNo, picked in the type list as a user does, with lines (good, quantity), saved; returns the messages.
+    ' A new voucher of warehouse 1 of the type TypeNo, picked in the type list as a user does, with lines (good, quantity), saved; returns the
+    ' messages and the lines of the error list (Errdlg, activated as the window manager would) with its details, which is then closed.
     Private Shared Function SavedOfType(ByVal G As frmGoodInOut, ByVal TypeNo As Integer, ByVal ParamArray Lines As String()) As List(Of String)
         Dialogs.Answering(Sub() G.cmdNew.PerformClick())
-        Return Dialogs.Answering(Sub()
+        Dim Errs As New List(Of String)
+        Return Dialogs.Answering(Of Errdlg)(Sub()
                                      G.dcmTypeNo.SelectedIndex = Enumerable.Range(0, G.dcmTypeNo.Items.Count).Single(Function(I) CInt(CType(G.dcmTypeNo.Items(I), DataRowView)("RecDlvType")) = TypeNo)
                                      Members.Invoke(G.dcmTypeNo, "OnSelectionChangeCommitted", EventArgs.Empty)
                                      Assert.Equal(CStr(TypeNo), G.txtTypeNo.Text)
@@ -72,7 +74,14 @@ Public Class InvAccJobs4Tests
                                          Next
                                      Next
                                      G.cmdSave.PerformClick()
-                                 End Sub)
+                                 End Sub, Sub(D)
+                                              Members.Invoke(D, "OnActivated", EventArgs.Empty)
+                                              Do While D.Details.Enabled
+                                                  D.Details.PerformClick()
+                                              Loop
+                                              Errs.AddRange(D.lstErrors.Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                              D.Close()
+                                          End Sub).Concat(Errs).ToList()
     End Function
 
     Private Shared Function Priced(ByVal RDType As Integer, ByVal RDNo As String) As String
@@ -101,6 +110,29 @@ Public Class InvAccJobs4Tests
             Dim G = CType(F, frmGoodInOut)
             Assert.Empty(SavedOfType(G, 297, "1001", "2", "1002", "1"))
             Assert.Equal("1001/2/150/300/200/60/40 1002/1/-/-/-/-/-", Priced(2, G.mseRDNo.Text))
+        End Sub)
+    End Sub
+
+    ' A receipt of a type that issues its voucher as it is saved (momentFlag, GRD_CreateAutoDoc): priced at the average fee, it gets
+    ' the warehouse voucher, stock 4 x 2500 debited against the category's counter account, and the screen shows its number; a good
+    ' without a fee is refused with the pricing run's message and the receipt is not kept.
+    <Fact>
+    Public Sub ReceiptOfAMomentTypeGetsItsVoucherAsItIsSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType = 198")
+        SQLLib.ExecuteX("Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, momEstimationFlag, momentFlag) Values (1, 198, N'رسيد با سند آني', 1, 1, 1)")
+        SQLLib.ExecuteX("Update GoodCategory Set AstCode = 11101, DivAstCode = 11301 Where CatCode = 1")
+        SQLLib.ExecuteX("Update Good Set AvgFee = 2500 Where GoodCode = N'1002'")
+        SQLLib.ExecuteX("Update Good Set AvgFee = Null Where GoodCode = N'1001'")
+        MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            Assert.Equal("", String.Join("|", SavedOfType(G, 198, "1002", "4")))
+            Dim Doc = SQLLib.SelectX("Select idEstDoc, AutoDocNo From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & Val(G.mseRDNo.Text)).Rows(0)
+            Assert.Equal(CStr(Doc("AutoDocNo")), G.tempDocNo.Text)
+            Assert.Equal("11101:10000/0 11301:0/10000", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where idAutoDoc = " & CInt(Doc("idEstDoc")) & " Order By idRow").
+                         Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & "/" & CDec(R(2)))))
+            Assert.Contains(SavedOfType(G, 198, "1001", "2"), Function(M) M.Contains("رسيد/تحويل قيمت گذاري نشده است"))
+            Assert.Equal(1, CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where RDType = 1 And TypeNo = 198")))
         End Sub)
     End Sub
 End Class
