@@ -306,11 +306,15 @@ Public Class ConfigJobsTests
         Ui.Run(Sub() SQLLib.ExecuteX("Update R_StatusType Set AstCode = 11102 Where DevID = 2 And StatusCode = 2"))
     End Sub
     ' The suite settings: a flag ticked is written at once; the two logos picked from .bmp files (the box clicked, the file chosen) are saved
-    ' and shown again when the screen opens (which a fresh database, with no logo, opens without an error).
+    ' and shown again when the screen opens (which a fresh database, with no logo, opens without an error); a logo's dialog cancelled keeps it.
+    ' The files lie in a folder of their own: the dialog lists the folder of the last file, and Mono's list of the ~2000 entries of /tmp
+    ' fails to paint under Xvfb (X BadAlloc, a GDI+ GenericError), which with no handler in the runner ends every form, the dialog too. The
+    ' folder is kept: it is the folder every later file dialog opens in (~/.mono/mwf_config), and Open in a folder gone shows a box.
     <Fact>
     Public Sub SuiteSettingsSaveTheFlagsAndTheTwoLogos()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        Dim Files = {1, 2}.Select(Function(K) IO.Path.Combine(IO.Path.GetTempPath(), "logo" & K & "_" & Process.GetCurrentProcess.Id & ".bmp")).ToArray
+        Dim Folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ConfigJobsTests")).FullName
+        Dim Files = {1, 2}.Select(Function(K) IO.Path.Combine(Folder, "logo" & K & "_" & Process.GetCurrentProcess.Id & ".bmp")).ToArray
         For K = 0 To 1
             Using B As New Bitmap(3 + K, 2)
                 B.SetPixel(0, 0, Color.Red)
@@ -331,6 +335,8 @@ Public Class ConfigJobsTests
                                                                 CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
                                                             End Sub))
                 Next
+                Assert.Empty(Dialogs.Answering(Of Form)(Sub() Members.Invoke(AssetJobsTests.Box(Of PictureBox)(F, "_Arm_1"), "OnClick", EventArgs.Empty),
+                                                        Sub(D) CType(SalaryJobsTests.Own(Dlg, "cancelButton"), Button).PerformClick()))
                 Members.Invoke(Cb, "OnClick", EventArgs.Empty)
             End Sub)
             Assert.False(CBool(TestDb.Scalar("Select InvMaxSerialCheck From Z_Config")))

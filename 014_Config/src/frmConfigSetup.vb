@@ -13,6 +13,8 @@ Partial Friend Class frmConfigSetup
         Dim FileName As String
         With CommonDialog1Open
             .Filter = "Pictures(*.bmp)|*.bmp"
+            ' Both logos share this dialog: a cancel kept the last logo's name, and it was stored again in the box clicked.
+            .FileName = ""
             .ShowDialog()
             FileName = .FileName
         End With
