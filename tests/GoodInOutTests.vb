@@ -17,7 +17,7 @@ Public Class GoodInOutTests
     End Sub
 
     ' Runs an action answering the message boxes and the error list (Errdlg) it shows; returns their texts.
-    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
+    Friend Shared Function Shown(ByVal Act As Action) As List(Of String)
         Dim Errs As New List(Of String)
         Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
                                                        For Each L As ListBox In F.Controls.Find("lstErrors", True)

@@ -4,10 +4,6 @@ Imports Xunit
 
 ' 013_InvAcc returns taken from an earlier voucher (issue 13): the return types defined in 014's configuration, then a return delivery and a return receipt entered from frmMain.
 Public Class InvAccJobs5Tests
-    Private Shared Function Box(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
-        Return CType(F.Controls.Find(Name, True).Single, T)
-    End Function
-
     ' Types a cell as a user does: starts its editor, writes, ends the edit.
     Private Shared Sub Typed(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
         G.vsfGoodList.Select(Row, Col)
@@ -25,18 +21,6 @@ Public Class InvAccJobs5Tests
         Assert.True(G.vsfGoodList.FinishEditing())
     End Sub
 
-    ' Runs an action answering the message boxes and the error list (Errdlg) it shows; returns their texts.
-    Private Shared Function Shown(ByVal Act As Action) As List(Of String)
-        Dim Errs As New List(Of String)
-        Dim Boxes = Dialogs.Answering(Of Form)(Act, Sub(F)
-                                                       For Each L As ListBox In F.Controls.Find("lstErrors", True)
-                                                           Errs.AddRange(L.Items.Cast(Of Object).Select(Function(O) CStr(O)))
-                                                       Next
-                                                       F.Close()
-                                                   End Sub)
-        Return Boxes.Concat(Errs).ToList()
-    End Function
-
     Private Shared Function Stock(ByVal Good As String) As Double
         Return CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'" & Good & "'"))
     End Function
@@ -50,29 +34,29 @@ Public Class InvAccJobs5Tests
     Private Shared Sub ReturnTypeDefined(ByVal RDType As Integer, ByVal No As Integer, ByVal Desc As String, ByVal BaseClass As Integer, ByVal BaseType As Integer)
         SQLLib.ExecuteX("Delete From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No)
         MainTests.FromRibbon("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
-            Box(Of Button)(F, "cmdNewRD").PerformClick()
-            Box(Of RadioButton)(F, "_optRDType_" & (RDType - 1)).Checked = True
-            Dim Code = Box(Of TextBox)(F, "txtRecDlvType")
+            AssetJobsTests.Box(Of Button)(F, "cmdNewRD").PerformClick()
+            AssetJobsTests.Box(Of RadioButton)(F, "_optRDType_" & (RDType - 1)).Checked = True
+            Dim Code = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvType")
             Code.Text = CStr(No)
             Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
-            Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = Desc
-            Box(Of TextBox)(F, "txtRDClassCode").Text = CStr(RDType)
-            Box(Of CheckBox)(F, "chkBackFlag").Checked = True
-            Box(Of CheckBox)(F, "chkBaseFlagRD").Checked = True
-            Box(Of RadioButton)(F, "_optBaseTypeClass_" & (BaseClass - 1)).Checked = True
-            Box(Of TextBox)(F, "txtBaseNameRD").Text = If(BaseClass = 1, "رسيد", "حواله")
-            Dim Base = Box(Of ComboBox)(F, "cmbBaseTypeNoRD")
+            AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = Desc
+            AssetJobsTests.Box(Of TextBox)(F, "txtRDClassCode").Text = CStr(RDType)
+            AssetJobsTests.Box(Of CheckBox)(F, "chkBackFlag").Checked = True
+            AssetJobsTests.Box(Of CheckBox)(F, "chkBaseFlagRD").Checked = True
+            AssetJobsTests.Box(Of RadioButton)(F, "_optBaseTypeClass_" & (BaseClass - 1)).Checked = True
+            AssetJobsTests.Box(Of TextBox)(F, "txtBaseNameRD").Text = If(BaseClass = 1, "رسيد", "حواله")
+            Dim Base = AssetJobsTests.Box(Of ComboBox)(F, "cmbBaseTypeNoRD")
             Base.SelectedIndex = Base.Items.Cast(Of DataRowView).ToList.FindIndex(Function(V) CInt(V("TypeCode")) = BaseType)
-            Box(Of CheckBox)(F, "chkBIReterive").Checked = True
-            Assert.Contains("ثبت شد", Dialogs.Answering(Sub() Box(Of Button)(F, "cmdSaveRD").PerformClick()))
+            AssetJobsTests.Box(Of CheckBox)(F, "chkBIReterive").Checked = True
+            Assert.Contains("ثبت شد", Dialogs.Answering(Sub() AssetJobsTests.Box(Of Button)(F, "cmdSaveRD").PerformClick()))
         End Sub)
         Assert.Equal("True True " & BaseClass & " " & BaseType & " True", String.Join(" ", SQLLib.SelectX("Select BackFlag, BaseFlag, BaseTypeClass, BaseTypeNo, BIReterive From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No).Rows(0).ItemArray))
     End Sub
 
     ' Saves on the screen a new voucher of warehouse 1 with lines (good, quantity); returns its number.
     Private Shared Function SavedOn(ByVal G As frmGoodInOut, ByVal ParamArray Items As String()) As String
-        Shown(Sub() G.cmdNew.PerformClick())
-        Assert.Empty(Shown(Sub()
+        GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
+        Assert.Empty(GoodInOutTests.Shown(Sub()
                                For I = 0 To Items.Length - 1 Step 2
                                    Typed(G, I \ 2 + 1, 5, Items(I))
                                    Typed(G, I \ 2 + 1, 13, Items(I + 1))
@@ -110,16 +94,16 @@ Public Class InvAccJobs5Tests
                        Dim RNo = SavedOn(Opened(M, "رسيد انبار"), "1001", "5", "1002", "3")
                        Dim S1 = Stock("1001"), S2 = Stock("1002")
                        Dim G = Opened(M, "برگشت حواله")
-                       Shown(Sub() G.cmdNew.PerformClick())
+                       GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
                        Assert.Equal("2931", G.txtTypeNo.Text)
                        G.BaseInv.Text = "1"
                        Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
-                       Assert.Empty(Shown(Sub()
+                       Assert.Empty(GoodInOutTests.Shown(Sub()
                                               Typed(G, 1, 3, RNo)
                                               Typed(G, 1, 4, "*")
                                           End Sub))
                        Assert.Equal({"1001", "5", "1002", "3"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13), G.vsfGoodList.TextMatrix(2, 5), G.vsfGoodList.TextMatrix(2, 13)})
-                       Assert.Empty(Shown(Sub()
+                       Assert.Empty(GoodInOutTests.Shown(Sub()
                                               Typed(G, 2, 13, "1")
                                               G.cmdSave.PerformClick()
                                           End Sub))
@@ -141,16 +125,16 @@ Public Class InvAccJobs5Tests
         Dim S1 = Stock("1001")
         MainTests.FromRibbon("حسابداري انبار", "برگشت رسيد", Sub(F)
             Dim G = CType(F, frmGoodInOut)
-            Shown(Sub() G.cmdNew.PerformClick())
+            GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
             Assert.Equal("1931", G.txtTypeNo.Text)
             G.BaseInv.Text = "1"
             Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
-            Assert.Empty(Shown(Sub()
+            Assert.Empty(GoodInOutTests.Shown(Sub()
                                    Typed(G, 1, 3, DNo)
                                    Picked(G, 1, 4, "2" & vbTab & "1001")
                                End Sub))
             Assert.Equal({"1001", "4"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13)})
-            Assert.Empty(Shown(Sub()
+            Assert.Empty(GoodInOutTests.Shown(Sub()
                                    Typed(G, 1, 13, "3")
                                    G.cmdSave.PerformClick()
                                End Sub))
@@ -170,13 +154,13 @@ Public Class InvAccJobs5Tests
         MainTests.FromRibbon("حسابداري انبار", "برگشت حواله", Sub(F)
             Dim G = CType(F, frmGoodInOut)
             Dim Taken = Sub()
-                            Shown(Sub() G.cmdNew.PerformClick())
+                            GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
                             G.dcmTypeNo.SelectedIndex = G.dcmTypeNo.Items.Cast(Of DataRowView).ToList.FindIndex(Function(V) CInt(V("RecDlvType")) = 2932)
                             Members.Invoke(G.dcmTypeNo, "OnSelectionChangeCommitted", EventArgs.Empty)
                             Assert.Equal("2932", G.txtTypeNo.Text)
                             G.BaseInv.Text = "1"
                             Members.Invoke(G.BaseInv, "OnLeave", EventArgs.Empty)
-                            Assert.Empty(Shown(Sub()
+                            Assert.Empty(GoodInOutTests.Shown(Sub()
                                                    Typed(G, 1, 3, RNo)
                                                    Typed(G, 1, 4, "*")
                                                End Sub))
@@ -184,14 +168,14 @@ Public Class InvAccJobs5Tests
             Taken()
             Dim Day = G.mseStrDate.Text
             G.mseStrDate.Text = "1405/01/05"
-            Assert.Equal({"تاریخ مبنای سطرهای1-" & Day & " ,بعدازتاریخ1405/01/05می باشد تاریخ اصلاح گردد"}, Shown(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal({"تاریخ مبنای سطرهای1-" & Day & " ,بعدازتاریخ1405/01/05می باشد تاریخ اصلاح گردد"}, GoodInOutTests.Shown(Sub() G.cmdSave.PerformClick()))
             Assert.Equal(0, Count())
             G.mseStrDate.Text = Day
-            Assert.Empty(Shown(Sub() G.cmdSave.PerformClick()))
+            Assert.Empty(GoodInOutTests.Shown(Sub() G.cmdSave.PerformClick()))
             Assert.Equal(1, Count())
             Taken()
             Assert.Equal({"1001", "0"}, {G.vsfGoodList.TextMatrix(1, 5), G.vsfGoodList.TextMatrix(1, 13)})
-            Assert.Equal({"مقدار را وارد كنيد."}, Shown(Sub() G.cmdSave.PerformClick()))
+            Assert.Equal({"مقدار را وارد كنيد."}, GoodInOutTests.Shown(Sub() G.cmdSave.PerformClick()))
         End Sub)
         Assert.Equal(1, Count())
     End Sub
@@ -227,7 +211,7 @@ Public Class InvAccJobs5Tests
                 Dim G = CType(F, frmGoodInOut)
                 Dim Code = Sub(T As String)
                                G.txtInvCode.Text = T
-                               Assert.Empty(Shown(Sub() Members.Invoke(G.txtInvCode, "OnValidating", New ComponentModel.CancelEventArgs)))
+                               Assert.Empty(GoodInOutTests.Shown(Sub() Members.Invoke(G.txtInvCode, "OnValidating", New ComponentModel.CancelEventArgs)))
                            End Sub
                 Code("75")
                 Assert.Equal({"75", "انبار دوم"}, {G.txtInvCode.Text, Trim(G.dcmInvCode.Text)})

@@ -3,7 +3,7 @@ Imports Xunit
 
 ' 006_Sale automatic invoices (ribbon "فروش") and 005_Inv locations (ribbon "انبار"); codes 94xx are this file's own.
 Public Class InvSaleJobs4Tests
-    Private Shared Function Rows(ByVal Sql As String) As String()
+    Friend Shared Function Rows(ByVal Sql As String) As String()
         Dim T As DataTable = Nothing
         Ui.Run(Sub() T = SQLLib.SelectX(Sql))
         Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray

@@ -9,12 +9,6 @@ Public Class InvSaleJobs5Tests
         Return Members.Field(F, "_" & Name)
     End Function
 
-    Private Shared Function Rows(ByVal Sql As String) As String()
-        Dim T As DataTable = Nothing
-        Ui.Run(Sub() T = SQLLib.SelectX(Sql))
-        Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
-    End Function
-
     ' Clicks a tree node where the user clicks it.
     Private Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode)
         Members.Invoke(T, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, N.Bounds.X + N.Bounds.Width \ 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
@@ -39,7 +33,7 @@ Public Class InvSaleJobs5Tests
                                    Good("QZM1A6380120260001", "38", "01", "6269179000001") & Good("QZM1A6400220260001", "40", "02", "6269179000002") &
                                    Good("QZM1A640320260001", "40", "3", "6269179000003", "زمستان"))
                End Sub)
-        Return CInt(Rows("Select GID From GoodGroup Where GCode = N'9179'")(0))
+        Return CInt(InvSaleJobs4Tests.Rows("Select GID From GoodGroup Where GCode = N'9179'")(0))
     End Function
 
     ' F2 on the group box opens the groups tree, where group Gid is picked.
@@ -97,7 +91,7 @@ Public Class InvSaleJobs5Tests
                                  Assert.True(F.IsDisposed)
                              End Sub)
         Assert.Equal({"QZM1A6380220260001 پيراهن مردانه 9179 " & Gid & " عدد 38 02 6269179000005", "QZM1A6400120260001 پيراهن مردانه 9179 " & Gid & " عدد 40 01 6269179000007"},
-                     Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
+                     InvSaleJobs4Tests.Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
                           " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن مردانه' Order By G.GoodCode"))
     End Sub
 
@@ -140,7 +134,7 @@ Public Class InvSaleJobs5Tests
                                  Assert.Equal({" تعداد 1 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
                              End Sub)
         Assert.Equal({"QZM1A6420120260001 پيراهن كتان 9179 " & Gid & " عدد 42 01 6269179000005"},
-                     Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
+                     InvSaleJobs4Tests.Rows("Select G.GoodCode, G.GoodName, G.CatCode, G.GID, G.CountUnit, C.Spec9, C.Spec10, C.OtherT3 From Good G Join GoodCompInfo C On C.GoodCode = G.GoodCode" &
                           " Where G.GoodCode Like N'QZ%' And G.GoodName = N'پيراهن كتان'"))
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodImport"))
     End Sub
@@ -160,7 +154,7 @@ Public Class InvSaleJobs5Tests
                                  Assert.Equal({"اين سطر حذف شود؟  "}, InvSaleJobsTests.Confirming(Sub() Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))))
                                  Assert.DoesNotContain("9179", Ids())
                              End Sub)
-        Assert.Empty(Rows("Select ID From I_GoodSource Where ID = 9179"))
+        Assert.Empty(InvSaleJobs4Tests.Rows("Select ID From I_GoodSource Where ID = 9179"))
     End Sub
 
     ' Batches (frmBatch): a batch found by its good and number is deleted once confirmed; the barcode panel lists the goods
@@ -179,7 +173,7 @@ Public Class InvSaleJobs5Tests
                                  C(F, "BatchNo").Text = "9179" : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
                                  Assert.Equal("سري پاييز", C(F, "BatchDsc").Text)
                                  Assert.Equal({"آيا مطمئن هستيد؟"}, InvSaleJobsTests.Confirming(Sub() C(F, "cmdDel").PerformClick()))
-                                 Assert.Empty(Rows("Select BatchNo From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'"))
+                                 Assert.Empty(InvSaleJobs4Tests.Rows("Select BatchNo From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'"))
                                  C(F, "ChkBarcode").Checked = True
                                  C(F, "chkProvider").EditValue = CStr(Gid)
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "CmdBarcodeRet").PerformClick()))

@@ -3,12 +3,6 @@ Imports Xunit
 
 ' 006_Sale screens (ribbon "فروش") as their users take them (fifth file); codes 985x are this file's own.
 Public Class SaleJobs5Tests
-    Private Shared Function Rows(ByVal Sql As String) As String()
-        Dim T As DataTable = Nothing
-        Ui.Run(Sub() T = SQLLib.SelectX(Sql))
-        Return T.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray
-    End Function
-
     ' Unit pricing (frmUnitPricing): a saved price list shows among the lists (details button) by its group and date; picked
     ' there, it is loaded again with its fees, and deleting it (confirmed) removes its rows and its line of the lists.
     <Fact>
@@ -40,7 +34,7 @@ Public Class SaleJobs5Tests
                                  Assert.Equal(1, G.Rows)
                                  Assert.Equal(0, Listed())
                              End Sub)
-        Assert.Empty(Rows("Select F.GoodCode From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9851"))
+        Assert.Empty(InvSaleJobs4Tests.Rows("Select F.GoodCode From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9851"))
     End Sub
 
     ' Account definition (frmAccDefinition): a detail account picked under its total is renamed through its dialog (the
@@ -66,7 +60,7 @@ Public Class SaleJobs5Tests
                                                                                                                         A.txtAstAccDesc.Text = "ماليات تكليفي فروش"
                                                                                                                         A.cmdSave.PerformClick()
                                                                                                                     End Sub))
-                                 Assert.Equal({"ماليات تكليفي فروش"}, Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
+                                 Assert.Equal({"ماليات تكليفي فروش"}, InvSaleJobs4Tests.Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
                                  D.fgAccDetails.Select(1, 0)
                                  Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_3.PerformClick()))
                                  Assert.Equal(1, D.fgAccDetails.Rows)
@@ -74,7 +68,7 @@ Public Class SaleJobs5Tests
                                  Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_2.PerformClick()))
                                  Assert.Equal(0, TotalRow())
                              End Sub)
-        Assert.Empty(Rows("Select AstAccCode From A_AstAccIdent Where AstAccCode = 118501 Union All Select TotalAccCode From A_TotalAccIdent Where TotalAccCode = 1185"))
+        Assert.Empty(InvSaleJobs4Tests.Rows("Select AstAccCode From A_AstAccIdent Where AstAccCode = 118501 Union All Select TotalAccCode From A_TotalAccIdent Where TotalAccCode = 1185"))
     End Sub
 
     ' Branch customers (frmCompanyLimit): a customer's code typed and left shows his details (his credit date, which this
@@ -98,7 +92,7 @@ Public Class SaleJobs5Tests
                                  Assert.Equal({"آيا مطمئن به حذف هستيد ؟"}, AssetJobsTests.Shown(Sub() L.cmdDel.PerformClick()))
                                  Assert.Equal("", L.CompanyCode.Text & L.DetailAccDesc.Text & L.Manager.Text)
                              End Sub)
-        Assert.Empty(Rows("Select CompanyCode From CompanyPersonIdent Where CompanyCode = 9852 Union All Select DetailAccCode From A_DetailAccIdent Where DetailAccCode = 9852"))
+        Assert.Empty(InvSaleJobs4Tests.Rows("Select CompanyCode From CompanyPersonIdent Where CompanyCode = 9852 Union All Select DetailAccCode From A_DetailAccIdent Where DetailAccCode = 9852"))
     End Sub
 
     ' Personnel of sets (frmPersonelSets): a member picked in the chosen set's list and deleted leaves the set (his record stays).
@@ -122,7 +116,7 @@ Public Class SaleJobs5Tests
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
                                  Assert.Equal({"9854"}, InSet(G))
                              End Sub)
-        Assert.Equal({"9853 ", "9854 985"}, Rows("Select PersonID, SetID From CompanyPersonels Where PersonID In (9853, 9854) Order By PersonID"))
+        Assert.Equal({"9853 ", "9854 985"}, InvSaleJobs4Tests.Rows("Select PersonID, SetID From CompanyPersonels Where PersonID In (9853, 9854) Order By PersonID"))
     End Sub
 
     ' Sets (frmSetIntroduction): the set picked in the grid is deleted and leaves the list.
@@ -141,7 +135,7 @@ Public Class SaleJobs5Tests
                                  Assert.DoesNotContain("986", Listed())
                                  Assert.Contains("987", Listed())
                              End Sub)
-        Assert.Equal({"987"}, Rows("Select SetID From S_CompanySets Where SetID In (986, 987)"))
+        Assert.Equal({"987"}, InvSaleJobs4Tests.Rows("Select SetID From S_CompanySets Where SetID In (986, 987)"))
     End Sub
 
     ' A group's price of a good (frmdetailgroupGoodFee): the pair found by its codes is deleted once confirmed; the group's
@@ -164,6 +158,6 @@ Public Class SaleJobs5Tests
                                  Assert.Equal("4400", P.Fee.Text)
                                  Assert.Equal({"آيا مطمئن به حذف هستيد ؟", ".حذف انجام شد"}, AssetJobsTests.Shown(Sub() P.cmdDel.PerformClick()))
                              End Sub)
-        Assert.Equal({"1001 3300"}, Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9856"))
+        Assert.Equal({"1001 3300"}, InvSaleJobs4Tests.Rows("Select F.GoodCode, F.Fee From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9856"))
     End Sub
 End Class
