@@ -800,19 +800,14 @@ BEGIN
     DECLARE @PricingType smallint
     SELECT @PricingType = ISNULL(t.PricingType, h.RDType) FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo WHERE h.idRD = @idRD
     IF @PricingType = 1
-        UPDATE GoodRecDlv SET
-            Fee = (SELECT g.AvgFee FROM Good g WHERE g.GoodCode = GoodRecDlv.GoodCode),
-            Price = Amount * (SELECT g.AvgFee FROM Good g WHERE g.GoodCode = GoodRecDlv.GoodCode)
-        WHERE idRD = @idRD AND ISNULL(Price, 0) = 0 AND EXISTS (SELECT 1 FROM Good g WHERE g.GoodCode = GoodRecDlv.GoodCode AND g.AvgFee > 0)
+        UPDATE d SET Fee = g.AvgFee, Price = d.Amount * g.AvgFee
+        FROM GoodRecDlv d JOIN Good g ON g.GoodCode = d.GoodCode
+        WHERE d.idRD = @idRD AND ISNULL(d.Price, 0) = 0 AND g.AvgFee > 0
     ELSE
-        UPDATE GoodRecDlv SET
-            Fee = (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
-            Price = Amount * (SELECT s.StdMatShare + s.StdWageShare + s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
-            MatPrice = Amount * (SELECT s.StdMatShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
-            WagePrice = Amount * (SELECT s.StdWageShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode),
-            OverPrice = Amount * (SELECT s.StdOverShare FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode)
-        WHERE idRD = @idRD AND ISNULL(Price, 0) = 0
-            AND EXISTS (SELECT 1 FROM INA_StandardFee s WHERE s.FinancYear = GoodRecDlv.FinancYear AND s.GoodCode = GoodRecDlv.GoodCode AND s.StdMatShare IS NOT NULL)
+        UPDATE d SET Fee = s.StdMatShare + s.StdWageShare + s.StdOverShare, Price = d.Amount * (s.StdMatShare + s.StdWageShare + s.StdOverShare),
+            MatPrice = d.Amount * s.StdMatShare, WagePrice = d.Amount * s.StdWageShare, OverPrice = d.Amount * s.StdOverShare
+        FROM GoodRecDlv d JOIN INA_StandardFee s ON s.FinancYear = d.FinancYear AND s.GoodCode = d.GoodCode
+        WHERE d.idRD = @idRD AND ISNULL(d.Price, 0) = 0 AND s.StdMatShare IS NOT NULL
 END
 GO
 -- Issues the voucher of each receipt/delivery in #idrds (INA_spDocControlDocGenWithiDRD): on its own date (@DocDate Null) or on @DocDate;
