@@ -331,7 +331,16 @@ Public Class RPJobsTests
             F.TempDocNo.Text = "جديد"
             Assert.Empty(Shown(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter))))
             F.DocDesc.Text = "انتقال وجه به تنخواه"
-            For Each C In {Tuple.Create(1, 1, "11191"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 7, "250000"),
+            ' F2 in the account cell opens the account tree; the user takes the subsidiary account with Enter.
+            F.fgList.Select(1, 1)
+            Assert.True(F.fgList.StartEditing(1, 1))
+            Assert.Empty(Dialogs.Answering(Of Sale.frmAccTreeview)(Sub() Members.Invoke(F.fgList.Editor, "OnKeyUp", New KeyEventArgs(Keys.F2)),
+                Sub(T)
+                    T.TreeView1.SelectedNode = T.TreeView1.Nodes.Find("Ast11191", True).Single
+                    Members.Invoke(T, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                    T.Close()
+                End Sub))
+            For Each C In {Tuple.Create(1, 3, "1001"), Tuple.Create(1, 7, "250000"),
                            Tuple.Create(2, 1, "11192"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "از صندوق"), Tuple.Create(2, 8, "200000")}
                 Assert.Empty(Shown(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
             Next

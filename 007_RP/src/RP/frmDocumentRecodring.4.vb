@@ -127,6 +127,7 @@ Partial Friend Class frmDocumentRecodring
                         frm._Type = 4
                         fgList.ColumnCollection(1).Editor = Astdropdown
                         Astdropdown.OpenDropDown()
+                        txtTemp.Text = Astdropdown.Text
 
 
                     Case 4
