@@ -167,12 +167,12 @@ Public Class RPJobs2Tests
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode)))
     End Sub
     ' Answers the save-file dialog (Mono draws it as a form) with a path in place of the name the screen offers.
-    Private Shared Sub SavedAs(ByVal Path As String, ByVal F As Form)
+    Friend Shared Sub SavedAs(ByVal Path As String, ByVal F As Form)
         All(F).OfType(Of ComboBox).First(Function(C) C.Text = "Cftb").Text = Path
         All(F).OfType(Of Button).First(Function(B) B.Text.Replace("&", "") = "Save").PerformClick()
     End Sub
 
-    Private Shared Function All(ByVal C As Control) As IEnumerable(Of Control)
+    Friend Shared Function All(ByVal C As Control) As IEnumerable(Of Control)
         Return {C}.Concat(C.Controls.Cast(Of Control).SelectMany(Function(X) All(X)))
     End Function
 
@@ -192,6 +192,7 @@ Public Class RPJobs2Tests
             Dim Duty = CType(Members.Field(F, "cmbDutyBank"), DevExpress.XtraEditors.ComboBoxEdit)
             Duty.SelectedIndex = Enumerable.Range(0, Duty.Properties.Items.Count).Single(Function(I) Duty.Properties.Items(I).ToString() = "بانك تجارت")
             Assert.Equal({"مقدار کد شعبه عهده نباید خالی باشد"}, Dialogs.Answering(Sub() CType(Members.Field(F, "btnLoad"), DevExpress.XtraEditors.SimpleButton).PerformClick()))
+            CType(Members.Field(F, "txtFromDate"), AcountExplorer.IDMCalendar).TextDate = "1405/01/01"
             Dim Detail = CType(Members.Field(F, "txtDetailCode"), Control)
             Detail.Text = "9703"
             Members.Invoke(F, "txtDetailCode_KeyDown", Detail, New KeyEventArgs(Keys.Return))

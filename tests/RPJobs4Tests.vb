@@ -58,6 +58,7 @@ Public Class RPJobs4Tests
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 900000
             F.CheqNo.Text = "941001"
+            F.Account.Text = "100200"
             F.SerialNo.Text = "9988776600941001"
             F.StrCheqDate.Text = "1405/12/10"
             F.Branch.SelectedIndex = 0

@@ -97,13 +97,16 @@ Public Class RPJobsTests
         End Sub)
     End Sub
 
-    ' A received cheque of the customer entered from the ribbon's receipt screen; returns its receipt number.
-    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal) As Integer
+    ' A received cheque of the customer on a bank with its account number, entered from the ribbon's receipt screen (on the day given, or today); returns its receipt number.
+    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal, Optional ByVal Bank As String = "بانك ملت", Optional ByVal Account As String = "100200", Optional ByVal Day As String = "") As Integer
         Dim No = 0
         FromRibbon("دريافت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
+            If Day <> "" Then F.ReceiveDate.Text = Day
             F.ntxtPrice.Value = Price
             F.CheqNo.Text = CheqNo
+            F.BankName.SelectedValue = Bank
+            F.Account.Text = Account
             F.SerialNo.Text = "99887766" & CheqNo.PadLeft(8, "0"c)
             F.StrCheqDate.Text = "1405/12/10"
             F.Branch.SelectedIndex = 0
@@ -560,6 +563,7 @@ Public Class RPJobsTests
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 615000
             F.CheqNo.Text = "940801"
+            F.Account.Text = "100200"
             F.SerialNo.Text = "9988776600940801"
             F.StrCheqDate.Text = "1405/12/10"
             F.Branch.SelectedIndex = 0

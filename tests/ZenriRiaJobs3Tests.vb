@@ -39,8 +39,8 @@ Public Class ZenriRiaJobs3Tests
         Dim No = J.Invoiced()
         Ui.Run(Sub()
                    Dim N = DateConvert.DtoN(Pub1.curDate)
-                   SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
-                                   " Values (N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
+                   SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, StatusDate, StrStatusDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
+                                   " Values (N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "', " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
                                    " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 2, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 2 And ReceiveNo = 9401" &
                                    " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 2 And ReceiveNo = 9401")
                End Sub)

@@ -1019,14 +1019,14 @@ namespace CreateClearDisk
                     criteria = (criteria + " AND RP.BankName IN( SELECT * FROM dbo.fnSplitStringToStringDataTable('@BanksName',',') )").Replace("@BanksName", chkBank.Text.Replace("'", "''"));
                 }
 
-                if (txtFromDate.Text != null && !string.IsNullOrEmpty(txtFromDate.Text))
+                if (txtFromDate.TextDate != null && !string.IsNullOrEmpty(txtFromDate.TextDate))
                 {
-                    criteria += " AND (strStatusDate >='" + txtFromDate.Text.Replace("'", "''") + "')";
+                    criteria += " AND (strStatusDate >='" + txtFromDate.TextDate.Replace("'", "''") + "')";
                 }
 
-                if (txtToDate.Text != null && !string.IsNullOrEmpty(txtToDate.Text))
+                if (txtToDate.TextDate != null && !string.IsNullOrEmpty(txtToDate.TextDate))
                 {
-                    criteria += " AND (strStatusDate <='" + txtToDate.Text.Replace("'", "''") + "')";
+                    criteria += " AND (strStatusDate <='" + txtToDate.TextDate.Replace("'", "''") + "')";
                 }
 
                 loadCheqInfo = getCheqInfoDataTable(strCheqInfo + criteria);
