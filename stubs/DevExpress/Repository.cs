@@ -70,8 +70,9 @@ namespace DevExpress.XtraEditors.Repository
         public virtual string GetDisplayText(object editValue) => editValue == null || editValue is DBNull ? NullText : DisplayFormat.GetDisplayText(editValue);
         protected internal virtual BaseEdit CreateEditor() => new TextEdit();
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
-        // An editor that works with these settings, for the grid (stubs/DevExpressGrid) to edit a cell with.
-        public BaseEdit CreateInplaceEditor() => CreateBoundEditor();
+        // An editor that works with these settings, for the grid (stubs/DevExpressGrid) to edit a cell with: as in DevExpress, the editor gets its own copy
+        // of the settings (with their event handlers), so what a ShownEditor handler sets on it (a filtered DataSource) stays with that editor.
+        public BaseEdit CreateInplaceEditor() { var e = CreateEditor(); e.UseProperties((RepositoryItem)MemberwiseClone()); return e; }
     }
 
     public class RepositoryItemCollection : List<RepositoryItem>

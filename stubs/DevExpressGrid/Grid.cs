@@ -49,8 +49,8 @@ namespace DevExpress.XtraGrid
                 if (e.RowIndex < 0) return;
                 View?.UiCellClick(e.RowIndex, e.ColumnIndex, Outer(e));
                 if (e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && Table.Rows[e.RowIndex].Cells[e.ColumnIndex] is DataGridViewCheckBoxCell) { View?.UiToggle(e.RowIndex, e.ColumnIndex); return; }
-                var was = Table.DownCell; Table.DownCell = null;
-                if (was != null && was.RowIndex == e.RowIndex && was.ColumnIndex == e.ColumnIndex && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && !Table.CurrentCell.ReadOnly) Table.BeginEdit(true);
+                var was = Table.DownCell; Table.DownCell = Point.Empty;
+                if (was == new Point(e.ColumnIndex + 1, e.RowIndex + 1) && e.Button == MouseButtons.Left && e.ColumnIndex >= 0 && !Table.IsCurrentCellInEditMode && View?.UiReadOnly(e.ColumnIndex) == false) Table.BeginEdit(true);
             };
             Table.Click += (s, e) => OnClick(e);
             Table.DoubleClick += (s, e) => OnDoubleClick(e);
@@ -132,8 +132,9 @@ namespace DevExpress.XtraGrid
     // keys the grid itself would take (Enter, arrows, Tab...) reach the view's KeyDown first; Enter ends an edit and stays on the row
     internal class GridTable : DataGridView
     {
-        internal DataGridViewCell DownCell;
-        protected override void OnMouseDown(MouseEventArgs e) { DownCell = CurrentCell; base.OnMouseDown(e); }
+        // the focused cell (column + 1, row + 1) as a mouse button went down: the view may show its rows anew before it goes up (a MouseDown handler's LayoutChanged)
+        internal Point DownCell;
+        protected override void OnMouseDown(MouseEventArgs e) { DownCell = CurrentCell == null ? Point.Empty : new Point(CurrentCell.ColumnIndex + 1, CurrentCell.RowIndex + 1); base.OnMouseDown(e); }
         internal bool Rebinding; internal Action Rebound; internal Func<KeyEventArgs, bool> PreviewKey; internal Keys Raised; internal bool EnterMovesNext;
         static bool Nav(Keys k) { k &= Keys.KeyCode; return k == Keys.Enter || k == Keys.Escape || k == Keys.Tab || k == Keys.Up || k == Keys.Down || k == Keys.Left || k == Keys.Right || k == Keys.PageUp || k == Keys.PageDown || k == Keys.Home || k == Keys.End || k == Keys.Delete || k == Keys.F2; }
         protected override bool ProcessCmdKey(ref Message msg, Keys keyData)

@@ -551,6 +551,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var t = Shown; var c = shownCols[k]; var item = EditorFor(r, c);
             if (item == null || item is RepositoryItemCheckEdit || t.Rows[r].Cells[k] is DataGridViewCheckBoxCell) return false;
+            if (editor != null && edRow == r && edCol == c) return true; // a click on the cell whose editor is open (below it, on a row made taller) keeps that editor
             CloseInplace(true);
             var ed = item.CreateInplaceEditor(); var v = GetRowCellValue(r, c);
             ed.EditValue = v is DBNull ? null : v; var rc = t.GetCellDisplayRectangle(k, r, false); rc.Offset(t.Location); ed.Bounds = rc; ed.RightToLeft = t.RightToLeft;
@@ -654,7 +655,8 @@ namespace DevExpress.XtraGrid.Views.Base
             showing = true;
             try
             {
-                if (t.IsCurrentCellInEditMode) t.CancelEdit();
+                // a cell in edit mode (opened by the click before a MouseDown handler's deferred LayoutChanged) is opened again on the rows shown anew
+                var editing = t.IsCurrentCellInEditMode; if (editing) { t.CancelEdit(); t.EndEdit(); }
                 var vis = VisibleColumnsInOrder();
                 var sig = string.Join("|", vis.Select(c => c.FieldName + ":" + c.GetCaption() + ":" + CellReadOnly(c) + ":" + c.SortOrder + ":" + ColumnType(c).Name + ":" + IsCheck(c) + ":" + IsPicture(c)));
                 if (sig != columnsSig)
@@ -684,7 +686,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     for (int h = 0; h < rows.Count; h++) { all[h] = new DataGridViewRow(); all[h].CreateCells(t); FillRow(all[h], h); }
                     t.Rows.AddRange(all);
                 }
-                if (focused >= 0 && focused < t.Rows.Count && t.Columns.Count > 0) { int ci = Math.Max(0, shownCols.IndexOf(FocusedColumn)); try { t.CurrentCell = t.Rows[focused].Cells[ci]; } catch (Exception) { } }
+                if (focused >= 0 && focused < t.Rows.Count && t.Columns.Count > 0) { int ci = Math.Max(0, shownCols.IndexOf(FocusedColumn)); try { t.CurrentCell = t.Rows[focused].Cells[ci]; } catch (Exception) { } if (editing) t.BeginEdit(true); }
                 t.RowHeadersVisible = !(this is Views.Grid.GridView gv) || gv.OptionsView.ShowIndicator;
                 t.ColumnHeadersVisible = !(this is Views.Grid.GridView gv2) || gv2.OptionsView.ShowColumnHeaders;
                 t.MultiSelect = OptionsSelection.MultiSelect;
@@ -816,6 +818,8 @@ namespace DevExpress.XtraGrid.Views.Base
             try { SetRowCellValue(r, c, v); } catch (Exception ex) { MessageBox.Show(ex.Message); }
         }
         internal virtual RepositoryItem EditorFor(int r, GridColumn c) => c.ColumnEdit;
+        // a column's options may change after its cells were shown (the view's Click unlocks it): its cells follow them when clicked
+        internal bool UiReadOnly(int k) { var t = Shown; if (t == null || k >= shownCols.Count || t.Columns[k] is DataGridViewCheckBoxColumn || t.Columns[k] is DataGridViewImageColumn) return true; return t.Columns[k].ReadOnly = CellReadOnly(shownCols[k]); }
         // a picture editor, or an image or byte[] field with no editor of its own, shows the picture
         bool IsPicture(GridColumn c) => c.ColumnEdit is RepositoryItemPictureEdit || c.ColumnEdit == null && (ColumnType(c) == typeof(byte[]) || typeof(Image).IsAssignableFrom(ColumnType(c)));
         static Image Picture(object v)

@@ -1,0 +1,64 @@
+Imports JMPUB
+Imports Xunit
+
+' 005_Inv (ribbon "انبار") and 006_Sale (ribbon "فروش") screens as their users take them (sixth file); codes 933x are this file's own.
+Public Class InvSaleJobs6Tests
+    ' A control or grid view the screen keeps in a WithEvents field (reached late-bound).
+    Private Shared Function C(ByVal F As Object, ByVal Name As String) As Object
+        Return Members.Field(F, "_" & Name)
+    End Function
+
+    ' Clicks a cell of the grid's table as the mouse does: pressed (the events queued by the press run), then released.
+    Private Shared Sub Clicked(ByVal T As DataGridView, ByVal Row As Integer, ByVal Col As Integer)
+        Dim R = T.GetCellDisplayRectangle(Col, Row, False)
+        Dim E As New MouseEventArgs(MouseButtons.Left, 1, R.X + R.Width \ 2, R.Y + 3, 0)
+        Members.Invoke(T, "OnMouseDown", E)
+        Application.DoEvents()
+        Members.Invoke(T, "OnClick", E)
+        Members.Invoke(T, "OnMouseClick", E)
+        Members.Invoke(T, "OnMouseUp", E)
+    End Sub
+
+    ' A sales request (frmGRDBchildGrid) filled in by hand: a click on a good's term (فرجه) opens its list, narrowed to that good's
+    ' terms, and the term picked is kept; a click on its quantity opens the cell, where the quantity is typed; the save writes both lines.
+    <Fact>
+    Public Sub SalesRequestTakesTheQuantitiesAndTermsTypedIntoItsCells()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (" & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I33')" &
+                                   " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1001', 30, 1 From GoodCreditH Where Aref = N'I33'" &
+                                   " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 60, 1 From GoodCreditH Where Aref = N'I33'" &
+                                   " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 90, 2 From GoodCreditH Where Aref = N'I33'")
+               End Sub)
+        MainTests.FromRibbon("انبار", "ثبت درخواست کالا",
+                             Sub(F)
+                                 Try
+                                     Dim GV1 = C(F, "GridView1")
+                                     Dim T = CType(C(F, "GoodGrid"), Control).Controls.OfType(Of DataGridView).First
+                                     Dim Col = Function(Caption As String) T.Columns.Cast(Of DataGridViewColumn).Single(Function(K) K.HeaderText = Caption).Index
+                                     For Each G In {"1002 90*2 2", "1001 30*1 3"}
+                                         Dim P = G.Split(" "c)
+                                         Dim R = Enumerable.Range(0, GV1.RowCount).First(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = P(0))
+                                         Clicked(T, R, Col("فرجه"))
+                                         Clicked(T, R, Col("فرجه"))
+                                         Dim Ed As Control = GV1.ActiveEditor
+                                         Dim Terms = CType(Ed.Controls(0), ComboBox)
+                                         Assert.Equal(If(P(0) = "1002", {"60*1", "90*2"}, {"30*1"}), Terms.Items.Cast(Of Object).Select(Function(O) CStr(O)).ToArray)
+                                         Terms.SelectedIndex = Terms.Items.IndexOf(P(1))
+                                         Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(Ed, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                                         Clicked(T, R, Col("مقدار"))
+                                         Clicked(T, R, Col("مقدار"))
+                                         T.EditingControl.Text = P(2)
+                                         Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(T, "ProcessDialogKey", Keys.Enter)))
+                                     Next
+                                     C(F, "DetailCode1").Text = "9331" : C(F, "DetailCode2").Text = "9332"
+                                     Assert.Empty(Dialogs.Answering(Sub() C(F, "TlbSaveAs").PerformClick()))
+                                 Finally
+                                     Dialogs.Answering(Sub() F.Close())
+                                 End Try
+                             End Sub)
+        Dim Lines As DataTable = Nothing
+        Ui.Run(Sub() Lines = SQLLib.SelectX("Select B.GoodCode, B.Amount, B.ItemDesc1 From GoodRDBase B Join GRDBHeader H On H.TypeNo = B.TypeNo And H.FinancYear = B.FinancYear And H.RDBaseNo = B.RDBaseNo Where H.TypeNo = 1805 And H.DetailCode1 = 9331 Order By B.GoodCode"))
+        Assert.Equal({"1001 3 30*1", "1002 2 90*2"}, Lines.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray)
+    End Sub
+End Class
