@@ -61,4 +61,31 @@ Public Class InvSaleJobs6Tests
         Ui.Run(Sub() Lines = SQLLib.SelectX("Select B.GoodCode, B.Amount, B.ItemDesc1 From GoodRDBase B Join GRDBHeader H On H.TypeNo = B.TypeNo And H.FinancYear = B.FinancYear And H.RDBaseNo = B.RDBaseNo Where H.TypeNo = 1805 And H.DetailCode1 = 9331 Order By B.GoodCode"))
         Assert.Equal({"1001 3 30*1", "1002 2 90*2"}, Lines.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray)
     End Sub
+
+    ' Unit pricing (frmUnitPricing): a customers' group code typed and left picks its group; the goods category picked in its list
+    ' (the click comes before the pick) is the one whose goods are listed, and a category code typed and left picks it in the list.
+    <Fact>
+    Public Sub UnitPricingListsTheGoodsOfTheCategoryPickedOrTyped()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into A_detailGroup (groupCode, groupName) Values (9333, N'همكاران')" &
+                                   " Insert Into GoodCategory (CatCode, CatName, CatType) Values (9333, N'لوازم يدكي', 1)" &
+                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Values (N'9333', N'فيلتر روغن', N'عدد', 9333)")
+               End Sub)
+        MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
+                                 Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.get_TextMatrix(I, 3)).ToArray
+                                 P.txtDetailClass.Text = "9333" : Members.Invoke(P.txtDetailClass, "OnValidating", New System.ComponentModel.CancelEventArgs)
+                                 Assert.Equal("همكاران", P.cmbDetailClass.Text)
+                                 Members.Invoke(P.cmbGoodGroup, "OnClick", EventArgs.Empty)
+                                 P.cmbGoodGroup.SelectedIndex = P.cmbGoodGroup.FindStringExact("لوازم يدكي")
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Assert.Equal({"9333"}, Listed())
+                                 P.txtGoodGroup.Text = "1" : Members.Invoke(P.txtGoodGroup, "OnValidating", New System.ComponentModel.CancelEventArgs)
+                                 Assert.Equal("مواد اوليه", P.cmbGoodGroup.Text)
+                                 Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
+                                 Assert.Equal({"1001", "1002"}, Listed())
+                             End Sub)
+    End Sub
 End Class

@@ -343,7 +343,7 @@ Public Class InvSaleJobsTests
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
-                                 P.mebDate.Focus() ' typed last: leaving a code box looks its text up in the combo, which Mono cannot match to a number key
+                                 P.mebDate.Focus()
                                  P.txtDetailClass.Text = "9175" : P.txtGoodGroup.Text = "1" : P.mebDate.Text = "1405/03/01"
                                  Assert.Empty(Dialogs.Answering(Sub() P._cmdAction_2.PerformClick()))
                                  Dim R = Enumerable.Range(1, G.Rows - 1).First(Function(I) G.get_TextMatrix(I, 3) = "1001")

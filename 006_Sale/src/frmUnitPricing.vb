@@ -43,6 +43,15 @@ Friend Class frmUnitPricing
         txtGoodGroup.Text = cmbGoodGroup.SelectedValue
     End Sub
 
+    ' The code boxes follow the item picked (Mono raises the combo's Click before the pick).
+    Private Sub cmbDetailClass_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDetailClass.TextChanged
+        If cmbDetailClass.SelectedIndex <> -1 Then txtDetailClass.Text = CStr(cmbDetailClass.SelectedValue)
+    End Sub
+
+    Private Sub cmbGoodGroup_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGoodGroup.TextChanged
+        If cmbGoodGroup.SelectedIndex <> -1 Then txtGoodGroup.Text = CStr(cmbGoodGroup.SelectedValue)
+    End Sub
+
     Private Sub cmdAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAction.Click
         Dim Index As Short = cmdAction.GetIndex(eventSender)
         Dim i As Short
@@ -357,7 +366,8 @@ EH2:
 
     Private Sub txtDetailClass_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtDetailClass.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
-        cmbDetailClass.SelectedValue = txtDetailClass.Text
+        ' in the code column's type: Mono's ComboBox matches SelectedValue without converting
+        cmbDetailClass.SelectedValue = Convert.ChangeType(Val(txtDetailClass.Text), RSDetailClass.Columns("Code").DataType)
         If cmbDetailClass.SelectedIndex = -1 Then txtDetailClass.Text = ""
         eventArgs.Cancel = Cancel
     End Sub
@@ -487,7 +497,7 @@ EH1:
 
     Private Sub txtGoodGroup_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtGoodGroup.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
-        cmbGoodGroup.SelectedValue = txtGoodGroup.Text
+        cmbGoodGroup.SelectedValue = Convert.ChangeType(Val(txtGoodGroup.Text), rsGoodGroup.Columns("Code").DataType)
         If cmbGoodGroup.SelectedIndex = -1 Then txtGoodGroup.Text = ""
         eventArgs.Cancel = Cancel
     End Sub
