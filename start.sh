@@ -34,6 +34,7 @@ DRV="$(dirname "$(dpkg -L libsqliteodbc | grep '/libsqlite3odbc\.so$')")"
 } >"$ODBC/odbcinst.ini"
 printf '[JMODBC]\nDriver=SQL Server\nServer=127.0.0.1\nPort=%s\nDatabase=misdb\nTDS_Version=7.3\n' "$PORT" >"$ODBC/odbc.ini"
 export ODBCSYSINI="$ODBC" ODBCINI="$ODBC/odbc.ini" JMPUB_CONFIG_DRIVER="${JMPUB_CONFIG_DRIVER:-SQLite3}"
+export FONTCONFIG_FILE="$REPO/stubs/fonts.conf"
 
 rm -f "$BIN/Config.mdb"
 sqlite3 "$BIN/Config.mdb" <"$REPO/Database/Config.sql"

@@ -88,4 +88,20 @@ Public Class InvSaleJobs6Tests
                                  Assert.Equal({"1001", "1002"}, Listed())
                              End Sub)
     End Sub
+
+    ' Receipts awaiting a price estimate (frmEstRep, a form in Arial): the Persian captions of its buttons and labels are drawn.
+    <Fact>
+    Public Sub EstimateReportDrawsItsPersianCaptions()
+        MainTests.FromRibbon("انبار", "برآورد رسيدها",
+                             Sub(F)
+                                 For Each Name In {"cmdView", "cmdExit", "Label13"}
+                                     Dim K As Control = C(F, Name)
+                                     Using B As New Drawing.Bitmap(K.Width, K.Height)
+                                         K.DrawToBitmap(B, New Drawing.Rectangle(0, 0, K.Width, K.Height))
+                                         ' dark pixels of the letters inside the control's border
+                                         Assert.True(Enumerable.Range(3, K.Width - 6).Any(Function(X) Enumerable.Range(3, K.Height - 6).Any(Function(Y) B.GetPixel(X, Y).GetBrightness < 0.3)), Name)
+                                     End Using
+                                 Next
+                             End Sub)
+    End Sub
 End Class
