@@ -55,8 +55,14 @@ CREATE TABLE I_GoodCategoryClass (
     Classname nvarchar(100) NOT NULL
 )
 GO
--- Class 4: the fixed assets' goods (002_Asset lists their names from the categories of this class); no screen adds a class.
+-- The classes the code names; no screen adds a class. 1 and 5: goods 011 orders (1 only with a price); 4: the fixed assets' goods (002_Asset lists their
+-- names from the categories of this class); 2, 3, 6: goods the asset screens take in from receipts and deliveries. The pricing screens list the classes but 4.
+INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (1, N'كالا و محصول')
+INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (2, N'تجهيزات')
+INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (3, N'ابزار آلات')
 INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (4, N'اموال و دارايي ثابت')
+INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (5, N'ساير كالاها')
+INSERT INTO I_GoodCategoryClass (ClassCode, Classname) VALUES (6, N'قطعات و لوازم')
 GO
 -- Goods import mapping (frmGood): row 0 holds Good field names, row 1 their captions, column by column of the imported sheet.
 CREATE TABLE GoodImport (

@@ -369,7 +369,7 @@ GO
 -- Rows the code search and the goods report find: the warehouse's detail class, a goods category and two goods.
 INSERT INTO A_DetailClass (ClassCode, ClassDesc, ClassType) SELECT 1, N'انبارها', 1 WHERE NOT EXISTS (SELECT 1 FROM A_DetailClass WHERE ClassCode = 1)
 INSERT INTO A_DetailClass (ClassCode, ClassDesc, ClassType) SELECT 26, N'بانكها', 26 WHERE NOT EXISTS (SELECT 1 FROM A_DetailClass WHERE ClassCode = 26)
-INSERT INTO GoodCategory (CatCode, CatName, CatType) SELECT 1, N'مواد اوليه', 1 WHERE NOT EXISTS (SELECT 1 FROM GoodCategory WHERE CatCode = 1)
+INSERT INTO GoodCategory (CatCode, CatName, CatType, CatclassCode) SELECT 1, N'مواد اوليه', 1, 1 WHERE NOT EXISTS (SELECT 1 FROM GoodCategory WHERE CatCode = 1)
 INSERT INTO Good (GoodCode, GoodName, CatCode, CountUnit) SELECT N'1001', N'پيچ فولادي', 1, N'عدد' WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = N'1001')
 INSERT INTO Good (GoodCode, GoodName, CatCode, CountUnit) SELECT N'1002', N'مهره فولادي', 1, N'عدد' WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = N'1002')
 GO

@@ -737,7 +737,10 @@ namespace C1.Win.C1FlexGrid
             if (ed == null && !string.IsNullOrEmpty(list) && list != "...")
             {
                 var cb = new ComboBox { DropDownStyle = list.StartsWith("|") ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList };
-                foreach (var s in list.Split('|')) if (s != "" && s != "...") cb.Items.Add(s);
+                // An item "#key;text" (or "#key*col;text") lists its text and puts its key in the cell.
+                var keys = new List<string>();
+                foreach (var s in list.Split('|')) if (s != "" && s != "...") { var k = s.StartsWith("#") && s.Contains(';'); keys.Add(k ? s.Substring(1, s.IndexOf(';') - 1).Split('*')[0] : s); cb.Items.Add(k ? s.Substring(s.IndexOf(';') + 1) : s); }
+                cb.Tag = keys;
                 cb.SelectionChangeCommitted += (s, e) => ComboCloseUp?.Invoke(this, new RowColEventArgs(editRow, editCol));
                 ed = cb;
             }
@@ -793,6 +796,7 @@ namespace C1.Win.C1FlexGrid
                     var ve = new ValidateEditEventArgs(r, c); ValidateEdit?.Invoke(this, ve);
                     if (ve.Cancel) return false;
                     var text = ed.Text; if (ed is ComboBox ecb && ecb.SelectedIndex != ecb.FindStringExact(text)) ecb.SelectedIndex = ecb.FindStringExact(text);
+                    if (ed is ComboBox kcb && kcb.Tag is List<string> keys && kcb.SelectedIndex >= 0) text = keys[kcb.SelectedIndex];
                     if (!SetDataEdit(r, c, text)) return false;
                 }
                 editor = null; editRow = editCol = -1;
