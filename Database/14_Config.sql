@@ -254,3 +254,16 @@ AS
 SELECT D.AstAccCode, A.AstAccDesc, D.ClassCode, C.ClassDesc, D.AllowFlag
 FROM A_AstDetAllow D INNER JOIN A_AstAccIdent A ON A.AstAccCode = D.AstAccCode INNER JOIN A_DetailClass C ON C.ClassCode = D.ClassCode
 GO
+-- A subsidiary account or a detail class added is given a row of A_AstDetAllow with each class / account, not allowed: frmAstIdentDetailAllow only ticks the rows there are.
+CREATE TRIGGER A_trAstAccIdentDetAllow ON A_AstAccIdent AFTER INSERT
+AS
+INSERT INTO A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) SELECT i.AstAccCode, C.ClassCode, 0 FROM inserted i CROSS JOIN A_DetailClass C
+WHERE NOT EXISTS (SELECT 1 FROM A_AstDetAllow D WHERE D.AstAccCode = i.AstAccCode AND D.ClassCode = C.ClassCode)
+GO
+CREATE TRIGGER A_trDetailClassAstDetAllow ON A_DetailClass AFTER INSERT
+AS
+INSERT INTO A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) SELECT A.AstAccCode, i.ClassCode, 0 FROM inserted i CROSS JOIN A_AstAccIdent A
+WHERE NOT EXISTS (SELECT 1 FROM A_AstDetAllow D WHERE D.AstAccCode = A.AstAccCode AND D.ClassCode = i.ClassCode)
+GO
+INSERT INTO A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) SELECT A.AstAccCode, C.ClassCode, 0 FROM A_AstAccIdent A CROSS JOIN A_DetailClass C
+GO

@@ -450,14 +450,9 @@ Public Class ConfigJobsTests
     ' The detail classes a subsidiary account takes: the cash account's class of warehouses ticked is saved.
     <Fact>
     Public Sub DetailClassTickedForASubsidiaryAccountIsSaved()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Select 1, N'انبارها', 1 Where Not Exists (Select 1 From A_DetailClass Where ClassCode = 1)" &
-                                   " Delete From A_AstDetAllow Where AstAccCode = 11101 Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11101, 1, 0)")
-               End Sub)
         AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز حسابهاي معين", Sub(F)
             Dim G = Grid(F, "vsfGoodList")
-            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "11101")
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "11101" AndAlso G.get_TextMatrix(X, 3) = "1")
             Assert.Equal("صندوق 1", G.get_TextMatrix(R, 2) & " " & G.get_TextMatrix(R, 3))
             BuyConfigJobsTests.Typed(G, R, 5, "True")
             Assert.Equal({"عمليات ثبت به درستي انجام شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))

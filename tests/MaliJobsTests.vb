@@ -7,8 +7,7 @@ Public Class MaliJobsTests
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    ' The subsidiary accounts take the detail class "انبارها" (as 014's frmAstIdentDetailAllow allows it).
-                   SQLLib.ExecuteX("Delete From A_AstDetAllow Where ClassCode = 1 And AstAccCode In (11101, 11301, 61101) " &
-                                   "Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Select AstAccCode, 1, 1 From A_AstAccIdent Where AstAccCode In (11101, 11301, 61101)")
+                   SQLLib.ExecuteX("Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11101, 11301, 61101)")
                End Sub)
     End Sub
 

@@ -71,7 +71,7 @@ Public Class RPJobs2Tests
                         "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9702, N'شعبه آزمون مانده', 1) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11193, N'تنخواه مانده آزمون', 111, 1, 0, 1) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11194, N'صندوق مانده آزمون', 111, 1, 0, 1) " &
-                        "Delete From A_AstDetAllow Where AstAccCode In (11193, 11194) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11193, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11194, 1, 1)")
+                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11193, 11194)")
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
@@ -115,7 +115,7 @@ Public Class RPJobs2Tests
         SQLLib.ExecuteX("Delete From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode & " Delete From A_AstAccIdent Where AstAccCode In (11195, 11196) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11195, N'تنخواه پيش نويس آزمون', 111, 1, 0, 1) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11196, N'صندوق پيش نويس آزمون', 111, 1, 0, 1) " &
-                        "Delete From A_AstDetAllow Where AstAccCode In (11195, 11196) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11195, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11196, 1, 1)")
+                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11195, 11196)")
         Dim No = 0, Listed = "", NewNo = 0
         Ui.Run(Sub()
                    Dim M As New frmMain

@@ -327,7 +327,7 @@ Public Class RPJobsTests
         SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (11191, 11192) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11191, N'تنخواه گردان آزمون', 111, 1, 0, 1) " &
                         "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11192, N'صندوق شعبه آزمون', 111, 1, 0, 1) " &
-                        "Delete From A_AstDetAllow Where AstAccCode In (11191, 11192) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11191, 1, 1) Insert Into A_AstDetAllow (AstAccCode, ClassCode, AllowFlag) Values (11192, 1, 1) " &
+                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11191, 11192) " &
                         "Delete From A_ArticleIdent Where ArticleCode = 9441 Insert Into A_ArticleIdent (ArticleCode, ArticleDesc) Values (9441, N'شارژ تنخواه گردان')")
         Dim No = 0
         FromMali(Sub(F)
