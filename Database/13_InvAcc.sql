@@ -46,6 +46,14 @@ INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (1, N'انبار
 GO
 INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (3, N'كاركنان')
 GO
+-- Kinds the code filters on: customers (011, 006, 007), units that use assets (002's cost centre column), cost centres and activities
+-- (P_vwCostCenter through A_vwDetailCostCenter, frmDescSearch), suppliers (011).
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (2, N'مشتريان')
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (4, N'مراكز هزينه اموال')
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (7, N'مراكز هزينه')
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (11, N'تامين كنندگان')
+INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (14, N'فعاليتها')
+GO
 -- Banks (007 RP: the bank of a paid cheque, cheque books, bank reconciliation).
 INSERT INTO A_DetailGroupType (ClassType, ClassTypeDesc) VALUES (26, N'بانكها')
 GO
