@@ -37,7 +37,7 @@ namespace ZenriRia.DistributionSystem.Sales
             RightToLeftLayout = true;
             StartPosition = FormStartPosition.CenterParent;
             Size = new Size(900, 560);
-            FlowLayoutPanel top = new FlowLayoutPanel { Dock = DockStyle.Top, Height = 70 };
+            FlowLayoutPanel top = new FlowLayoutPanel { Dock = DockStyle.Top, AutoSize = true };
             top.Controls.AddRange(new Control[] { new Label { Text = "مرکز توزیع:", AutoSize = true }, ucDS, new Label { Text = "مشتری:", AutoSize = true }, ucCustomer,
                 new Label { Text = "ویزیتور:", AutoSize = true }, ucVisitor, new Label { Text = "تاریخ:", AutoSize = true }, orderDate, new Label { Text = "نوع:", AutoSize = true }, cmbType, btnAdd, btnOk });
             Controls.Add(grid);
