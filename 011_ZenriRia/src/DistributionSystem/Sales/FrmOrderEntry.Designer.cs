@@ -489,14 +489,14 @@ namespace ZenriRia.DistributionSystem.Sales
             this.AutoScaleDimensions = new System.Drawing.SizeF(96F, 96F);
             this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi;
             this.ClientSize = new System.Drawing.Size(1624, 706);
-            this.Controls.Add(this.radGroupBox1);
-            this.Controls.Add(this.radGroupBox2);
-            this.Controls.Add(this.RadPageOrder);
             this.Controls.Add(this.ucDS);
             this.Controls.Add(this.ucVisitor);
             this.Controls.Add(this.ucCustomer);
+            this.Controls.Add(this.radGroupBox2);
+            this.Controls.Add(this.RadPageOrder);
             this.Controls.Add(this.radButton7);
             this.Controls.Add(this.btnOk);
+            this.Controls.Add(this.radGroupBox1);
             this.Font = new System.Drawing.Font("Tahoma", 10.25F);
             this.Icon = ((System.Drawing.Icon)(resources.GetObject("$this.Icon")));
             this.Name = "FrmOrderEntry";
