@@ -222,7 +222,8 @@ Public Module Pub1
     Public Enum enmFormState
         None = 0
         Normal = 0
-        Ready = 0
+        ' Ready for a voucher number (frmAccDocuments' cmdNew and delete): Find's number box open, the lines cleared.
+        Ready = 5
         Main = 0
         View = 1
         Browsing = 1

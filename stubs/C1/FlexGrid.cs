@@ -352,7 +352,7 @@ namespace C1.Win.C1FlexGrid
         public int Count
         {
             get => list.Count;
-            set { value = Math.Max(0, value); while (list.Count > value) RemoveAt(list.Count - 1, false); while (list.Count < value) InsertAt(list.Count, new T(), false); grid.CursorToData(); grid.Changed(); }
+            set { value = Math.Max(0, value); while (list.Count > value) RemoveAt(list.Count - 1, true); while (list.Count < value) InsertAt(list.Count, new T(), false); grid.CursorToData(); grid.Changed(); }
         }
         public int Fixed { get => fixedCount; set { fixedCount = value; if (Count < value) Count = value; grid.Changed(); } }
         public int Frozen { get => frozen; set { frozen = value; grid.Changed(); } }
