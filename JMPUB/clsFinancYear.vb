@@ -21,15 +21,16 @@ Public Class clsFinancYear
         Return True
     End Function
 
-    ' 0 when the date text is a valid date inside the year, -1 when invalid, -2 when outside (with a message if ShowMsg).
-    Public Function DateCorrect(ByVal DateText As String, Optional ByVal ShowMsg As Boolean = True) As Integer
+    ' 0 when the date text is a valid date (inside the year when InYear), -1 with a message when invalid, -2 with a message when outside the year.
+    ' InYear False leaves the year to the caller (FrmGoodInOut checks it with its own message).
+    Public Function DateCorrect(ByVal DateText As String, Optional ByVal InYear As Boolean = True) As Integer
         Dim N As Integer = DateConvert.DtoN(DateText)
         If N < 0 Then
-            If ShowMsg Then Message.Msg("تاريخ نامعتبر است", MsgBoxStyle.OkOnly)
+            Message.Msg("تاريخ نامعتبر است", MsgBoxStyle.OkOnly)
             Return -1
         End If
-        If N < StartDate Or N > EndDate Then
-            If ShowMsg Then Message.Msg("تاريخ خارج از سال مالي " & Financyear & " است", MsgBoxStyle.OkOnly)
+        If InYear And (N < StartDate Or N > EndDate) Then
+            Message.Msg("تاريخ خارج از سال مالي " & Financyear & " است", MsgBoxStyle.OkOnly)
             Return -2
         End If
         Return 0
