@@ -399,8 +399,9 @@ Partial Friend Class frmAccOverView
         FromCost.Text = TmpFcost
         ToCost.Text = TmpTcost
         ' If this changes the system, SelectedValueChanged reloads Opcode's list. Opcode is
-        ' therefore set after it, so the reload cannot overwrite its selection.
-        SystemID.SelectedValue = -1
+        ' therefore set after it, so the reload cannot overwrite its selection. -1 is given in
+        ' SysCode's type (smallint): Mono's ComboBox matches SelectedValue without converting.
+        SystemID.SelectedValue = CShort(-1)
         Opcode.SelectedValue = -1
         ChkEndDoc.Checked = True
         ChkFirstDoc.Checked = True
