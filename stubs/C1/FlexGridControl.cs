@@ -320,7 +320,8 @@ namespace C1.Win.C1FlexGrid
         public string StyleInfo { get; set; }
         public string ClipSeparators { get; set; } = "\t\n";
         public int EditMaxLength { get; set; }
-        public Color BackColorAlternate { get => Styles.Alternate.BackColor; set => Styles.Alternate.BackColor = value; }
+        // Unset, the alternate style takes the normal style's colour, as the grid's styles inherit.
+        public Color BackColorAlternate { get => !Styles.Alternate.BackColor.IsEmpty ? Styles.Alternate.BackColor : !Styles.Normal.BackColor.IsEmpty ? Styles.Normal.BackColor : BackColor; set => Styles.Alternate.BackColor = value; }
         public Color GridColor { get; set; } = Color.FromArgb(210, 210, 210);
         public Color GridColorFixed { get; set; } = Color.Gray;
         public bool Redraw { get => redraw; set { redraw = value; if (value) { dirty = true; Invalidate(); } } }
