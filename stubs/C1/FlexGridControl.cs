@@ -738,7 +738,10 @@ namespace C1.Win.C1FlexGrid
             if (ed == null && !string.IsNullOrEmpty(list) && list != "...")
             {
                 var cb = new ComboBox { DropDownStyle = list.StartsWith("|") ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList };
-                foreach (var s in list.Split('|')) if (s != "" && s != "...") cb.Items.Add(s);
+                // A translated list ("#key;text", "#key*col;text") shows the texts and gives the cell the keys.
+                var keys = new List<string>();
+                foreach (var s in list.Split('|')) if (s != "" && s != "...") { var m = Regex.Match(s, @"^#([^;*]*)(\*\d+)?;"); keys.Add(m.Success ? m.Groups[1].Value : null); cb.Items.Add(s.Substring(m.Length)); }
+                if (keys.Any(k => k != null)) cb.Tag = keys;
                 cb.SelectionChangeCommitted += (s, e) => ComboCloseUp?.Invoke(this, new RowColEventArgs(editRow, editCol));
                 ed = cb;
             }
@@ -746,7 +749,8 @@ namespace C1.Win.C1FlexGrid
             editor = ed; editRow = r; editCol = c;
             var v = GetData(r, c);
             var text = v == null || v is DBNull ? "" : v is IFormattable && !(v is DateTime) && !(v is double || v is decimal || v is float) ? Convert.ToString(v) : GetDataDisplay(r, c);
-            if (ed is ComboBox cbx && cbx.DropDownStyle == ComboBoxStyle.DropDownList) cbx.SelectedIndex = cbx.Items.IndexOf(text); else ed.Text = text;
+            if (ed is ComboBox kcb && kcb.Tag is List<string> ks && ks.Contains(text)) kcb.SelectedIndex = ks.IndexOf(text);
+            else if (ed is ComboBox cbx && cbx.DropDownStyle == ComboBoxStyle.DropDownList) cbx.SelectedIndex = cbx.Items.IndexOf(text); else ed.Text = text;
             ed.Font = ResolveStyle(r, c).Font; ed.RightToLeft = RightToLeft;
             ShowCell(r, c);
             var rc = GetCellRect(r, c); ed.Bounds = new Rectangle(rc.X + 1, rc.Y + 2, rc.Width - 2, rc.Height - 3);
@@ -794,6 +798,7 @@ namespace C1.Win.C1FlexGrid
                     var ve = new ValidateEditEventArgs(r, c); ValidateEdit?.Invoke(this, ve);
                     if (ve.Cancel) return false;
                     var text = ed.Text; if (ed is ComboBox ecb && ecb.SelectedIndex != ecb.FindStringExact(text)) ecb.SelectedIndex = ecb.FindStringExact(text);
+                    if (ed is ComboBox kcb && kcb.Tag is List<string> ks && kcb.SelectedIndex >= 0) text = ks[kcb.SelectedIndex] ?? text;
                     if (!SetDataEdit(r, c, text)) return false;
                 }
                 editor = null; editRow = editCol = -1;
