@@ -11,7 +11,7 @@ Public Class StocktakingTests
     End Property
 
     ' Warehouse 74 with its stock; Tagged adds tags 1 and 2 of month 12 for ST1 and ST2 (dated 1405/12/20 when Dated).
-    Private Shared Sub Seed(ByVal Tagged As Boolean, Optional ByVal Dated As Boolean = False)
+    Friend Shared Sub Seed(ByVal Tagged As Boolean, Optional ByVal Dated As Boolean = False)
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Clean()
@@ -31,7 +31,7 @@ Public Class StocktakingTests
     End Sub
 
     ' Opens the ribbon button's screen, runs Check on it, then removes warehouse 74.
-    Private Shared Sub OnScreen(ByVal Button As String, ByVal Check As Action(Of Form))
+    Friend Shared Sub OnScreen(ByVal Button As String, ByVal Check As Action(Of Form))
         Try
             MainTests.FromRibbon("حسابداري انبار", Button, Check)
         Finally
