@@ -153,7 +153,7 @@ namespace C1.Win.C1FlexGrid
             {
                 var t = r >= rows.Fixed ? C.DataType : null;
                 if (coerce && t != null) { try { value = Coerce(value, t); } catch (Exception) { return false; } }
-                if (value == null || value as string == "") R.data.Remove(C); else R.data[C] = value; // an empty text leaves the cell empty (null), as the grid keeps it
+                if (value == null) R.data.Remove(C); else R.data[C] = value;
             }
             if (redraw) Invalidate();
             CellChanged?.Invoke(this, new RowColEventArgs(r, c));
