@@ -193,11 +193,12 @@ Partial Friend Class frmInvVerify_Ins2
             End If
             ' Only PaleGreen cells accept editing. The starting value is kept in OldValue only
             ' when the edit is allowed.
+            ' An open count not yet taken is empty and is kept as 0.
             If .Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, EventArgs.Row, EventArgs.Col, EventArgs.Row, EventArgs.Col) <> Color.PaleGreen Then
                 .FinishEditing(True)
                 EventArgs.Cancel = True
             Else
-                OldValue = fgList(EventArgs.Row, EventArgs.Col)
+                OldValue = .ValueMatrix(EventArgs.Row, EventArgs.Col)
 
             End If
         End With
