@@ -50,7 +50,7 @@ namespace C1.Win.C1FlexGrid
         internal void Changed() { dirty = true; if (redraw) Invalidate(); }
         internal void StructureChanged(RowCol rc, bool added)
         {
-            if (!added && rc is Row && row >= rows.Count) { row = rows.Count > rows.Fixed ? rows.Count - 1 : -1; rowSel = row; }
+            if (!added && rc is Row && row >= rows.Count) { row = rows.Count - 1; rowSel = row; }
             if (!added && rc is Column && col >= cols.Count) { col = cols.Count - 1; colSel = col; }
             if (added) CursorToData();
         }
