@@ -54,10 +54,10 @@ namespace C1.Win.C1FlexGrid
             if (!added && rc is Column && col >= cols.Count) { col = cols.Count - 1; colSel = col; }
             if (added) CursorToData();
         }
-        // Rows that arrive in an empty grid put the cursor on the first data cell, as the grid does.
+        // Rows that arrive in an empty grid (the cursor on no row, or on the fixed row it was left on) put the cursor on the first data cell, as the grid does.
         internal void CursorToData()
         {
-            if (rows != null && cols != null && row < 0 && rows.Count > rows.Fixed && cols.Count > cols.Fixed) { row = rowSel = rows.Fixed; col = colSel = cols.Fixed; }
+            if (rows != null && cols != null && row < rows.Fixed && rows.Count > rows.Fixed && cols.Count > cols.Fixed) { row = rowSel = rows.Fixed; col = colSel = cols.Fixed; }
         }
         internal int RowTop(int r) { Arrange(); var l = lRows.FirstOrDefault(a => a[0] == r); return l == null ? -1 : l[1]; }
         internal int ColLeft(int c) { Arrange(); var l = lCols.FirstOrDefault(a => a[0] == c); return l == null ? -1 : l[1]; }
