@@ -54,10 +54,10 @@ namespace C1.Win.C1FlexGrid
             if (!added && rc is Column && col >= cols.Count) { col = cols.Count - 1; colSel = col; }
             if (added) CursorToData();
         }
-        // Rows that arrive in an empty grid put the cursor on the first data cell, as the grid does.
+        // Rows that arrive in an empty grid (the cursor on no row, or on the fixed row it was left on) put the cursor on the first data cell, as the grid does.
         internal void CursorToData()
         {
-            if (rows != null && cols != null && row < 0 && rows.Count > rows.Fixed && cols.Count > cols.Fixed) { row = rowSel = rows.Fixed; col = colSel = cols.Fixed; }
+            if (rows != null && cols != null && row < rows.Fixed && rows.Count > rows.Fixed && cols.Count > cols.Fixed) { row = rowSel = rows.Fixed; col = colSel = cols.Fixed; }
         }
         internal int RowTop(int r) { Arrange(); var l = lRows.FirstOrDefault(a => a[0] == r); return l == null ? -1 : l[1]; }
         internal int ColLeft(int c) { Arrange(); var l = lCols.FirstOrDefault(a => a[0] == c); return l == null ? -1 : l[1]; }
@@ -320,7 +320,8 @@ namespace C1.Win.C1FlexGrid
         public string StyleInfo { get; set; }
         public string ClipSeparators { get; set; } = "\t\n";
         public int EditMaxLength { get; set; }
-        public Color BackColorAlternate { get => Styles.Alternate.BackColor; set => Styles.Alternate.BackColor = value; }
+        // Unset, the alternate style takes the normal style's colour, as the grid's styles inherit.
+        public Color BackColorAlternate { get => !Styles.Alternate.BackColor.IsEmpty ? Styles.Alternate.BackColor : !Styles.Normal.BackColor.IsEmpty ? Styles.Normal.BackColor : BackColor; set => Styles.Alternate.BackColor = value; }
         public Color GridColor { get; set; } = Color.FromArgb(210, 210, 210);
         public Color GridColorFixed { get; set; } = Color.Gray;
         public bool Redraw { get => redraw; set { redraw = value; if (value) { dirty = true; Invalidate(); } } }
@@ -737,7 +738,10 @@ namespace C1.Win.C1FlexGrid
             if (ed == null && !string.IsNullOrEmpty(list) && list != "...")
             {
                 var cb = new ComboBox { DropDownStyle = list.StartsWith("|") ? ComboBoxStyle.DropDown : ComboBoxStyle.DropDownList };
-                foreach (var s in list.Split('|')) if (s != "" && s != "...") cb.Items.Add(s);
+                // A translated list ("#key;text", "#key*col;text") shows the texts and gives the cell the keys.
+                var keys = new List<string>();
+                foreach (var s in list.Split('|')) if (s != "" && s != "...") { var m = Regex.Match(s, @"^#([^;*]*)(\*\d+)?;"); keys.Add(m.Success ? m.Groups[1].Value : null); cb.Items.Add(s.Substring(m.Length)); }
+                if (keys.Any(k => k != null)) cb.Tag = keys;
                 cb.SelectionChangeCommitted += (s, e) => ComboCloseUp?.Invoke(this, new RowColEventArgs(editRow, editCol));
                 ed = cb;
             }
@@ -745,7 +749,8 @@ namespace C1.Win.C1FlexGrid
             editor = ed; editRow = r; editCol = c;
             var v = GetData(r, c);
             var text = v == null || v is DBNull ? "" : v is IFormattable && !(v is DateTime) && !(v is double || v is decimal || v is float) ? Convert.ToString(v) : GetDataDisplay(r, c);
-            if (ed is ComboBox cbx && cbx.DropDownStyle == ComboBoxStyle.DropDownList) cbx.SelectedIndex = cbx.Items.IndexOf(text); else ed.Text = text;
+            if (ed is ComboBox kcb && kcb.Tag is List<string> ks && ks.Contains(text)) kcb.SelectedIndex = ks.IndexOf(text);
+            else if (ed is ComboBox cbx && cbx.DropDownStyle == ComboBoxStyle.DropDownList) cbx.SelectedIndex = cbx.Items.IndexOf(text); else ed.Text = text;
             ed.Font = ResolveStyle(r, c).Font; ed.RightToLeft = RightToLeft;
             ShowCell(r, c);
             var rc = GetCellRect(r, c); ed.Bounds = new Rectangle(rc.X + 1, rc.Y + 2, rc.Width - 2, rc.Height - 3);
@@ -793,6 +798,7 @@ namespace C1.Win.C1FlexGrid
                     var ve = new ValidateEditEventArgs(r, c); ValidateEdit?.Invoke(this, ve);
                     if (ve.Cancel) return false;
                     var text = ed.Text; if (ed is ComboBox ecb && ecb.SelectedIndex != ecb.FindStringExact(text)) ecb.SelectedIndex = ecb.FindStringExact(text);
+                    if (ed is ComboBox kcb && kcb.Tag is List<string> ks && kcb.SelectedIndex >= 0) text = ks[kcb.SelectedIndex] ?? text;
                     if (!SetDataEdit(r, c, text)) return false;
                 }
                 editor = null; editRow = editCol = -1;
