@@ -242,6 +242,11 @@ SELECT a.CatCode AS OldExists, T.SysCode, T.UserTypeCode, T.UserTypeDesc, C.CatC
 FROM Z_UserType T CROSS JOIN GoodCategory C
 LEFT JOIN I_UserTypeGoodCategoryAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.CatCode = C.CatCode
 GO
+-- The same list under the name that 013 frmGood (recalling a good), frmGoodOptional and 005 FrmGoodGen read.
+CREATE VIEW I_vuUserTypeGoodCategoryAllow
+AS
+SELECT * FROM I_vwUserTypeGoodCategoryAllow
+GO
 CREATE VIEW I_vwUserTypeRecDlvTypeAllow
 AS
 SELECT a.RecDlvType AS Id, T.SysCode, T.UserTypeCode, T.UserTypeDesc, R.RDType, R.RecDlvType, R.RecDlvTypeDsc, ISNULL(a.Allow, 0) AS Allow, a.RecDlvType AS RecordExists

@@ -244,11 +244,11 @@ CREATE VIEW PF40_V1 AS
 SELECT CASE WHEN EXISTS (SELECT 1 FROM P_Action A WHERE A.Yeeaar = N.Y AND A.Moonth = N.M) THEN N.Y END AS yeeaar, N.M AS mnth
 FROM (SELECT CASE WHEN Moonth = 12 THEN Yeeaar + 1 ELSE Yeeaar END AS Y, CASE WHEN Moonth = 12 THEN 1 ELSE Moonth + 1 END AS M FROM P_CalcMonth) N
 GO
--- Staff with work records for the month and no final order whose calculation month has come.
+-- Staff with work records for the month and no final order whose calculation month has come, with the name frmOrderTest lists.
 CREATE FUNCTION P_OrderCheck (@Y int, @M int)
 RETURNS TABLE
 AS
-RETURN (SELECT A.Pcode, P.Fname, P.Lname FROM P_Action A JOIN P_Personel P ON A.Pcode = P.Pcode
+RETURN (SELECT A.Pcode, P.Fname + ' ' + P.Lname AS PName FROM P_Action A JOIN P_Personel P ON A.Pcode = P.Pcode
         WHERE A.Yeeaar = @Y AND A.Moonth = @M AND P.idLeaveCause IS NULL
           AND NOT EXISTS (SELECT 1 FROM P_SalaryOrderLast O WHERE O.Pcode = A.Pcode AND O.CalcYear * 100 + O.CalcMonth <= @Y * 100 + @M))
 GO

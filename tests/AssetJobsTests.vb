@@ -277,9 +277,9 @@ Public Class AssetJobsTests
     ' Credit days of two customers of a detail class for two goods of a goods group: loaded, set, saved, then one cleared; an empty class is refused.
     <Fact>
     Public Sub InvoiceCreditDaysAreSetPerCustomerAndGood()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inv_GoodPersonCredit Delete From A_DetailAccIdent Where DetailAccCode In (9501, 9502) Delete From A_DetailClass Where ClassCode = 95" &
+        FreshDbJobsTests.Classed(95, "مشتريان آزمون", 2)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inv_GoodPersonCredit Delete From A_DetailAccIdent Where DetailAccCode In (9501, 9502)" &
                                      " Delete From Good Where GoodCode In (N'95001', N'95002') Delete From GoodGroup Where GID = 95" &
-                                     " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'مشتريان آزمون', 2)" &
                                      " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9501, N'مشتري الف', 95)" &
                                      " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9502, N'مشتري ب', 95)" &
                                      " Insert Into GoodGroup (GID, GCode, GName) Values (95, N'95', N'گروه آزمون')" &

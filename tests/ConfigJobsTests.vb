@@ -404,10 +404,8 @@ Public Class ConfigJobsTests
     ' (its row updated).
     <Fact>
     Public Sub DetailClassTickedForAUserTypeIsSavedAndUnticked()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From I_UserTypeDetailClassAllow Where ClassCode = 9171 Delete From A_DetailClass Where ClassCode = 9171 Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9171, N'مشتريان شمال', 2)")
-               End Sub)
+        FreshDbJobsTests.Classed(9171, "مشتريان شمال", 2)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_UserTypeDetailClassAllow Where ClassCode = 9171"))
         Dim Kept = Function() BuyConfigJobsTests.Rows("Select SysCode, UserTypeCode, AllowFlag From I_UserTypeDetailClassAllow Where ClassCode = 9171")
         For Each Allow In {"True", "False"}
             AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز انواع كاربر", Sub(F)

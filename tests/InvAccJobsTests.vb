@@ -186,37 +186,9 @@ Public Class InvAccJobsTests
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 93001")
         SQLLib.ExecuteX("Delete From A_DetailClass Where ClassCode = 93")
-        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
-            Dim L = CType(F, frmDetailClassIdent)
-            Dim Shown = Dialogs.Answering(Of frmDetailClass)(Sub() L.cmdIns.PerformClick(),
-                Sub(D)
-                    D.ClassCode.Text = "93"
-                    Members.Invoke(D.ClassCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-                    D.ClassDesc.Text = "پيمانكاران"
-                    D.classType.SelectedIndex = 0
-                    D.cmdOk.PerformClick()
-                End Sub)
-            Assert.Empty(Shown)
-            Assert.Equal("پيمانكاران", CStr(TestDb.Scalar("Select ClassDesc From A_DetailClass Where ClassCode = 93")))
-            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", 93)
-            Shown = Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
-                Sub(D)
-                    If TypeOf D Is frmDetailAccIdent Then
-                        Dim A = CType(D, frmDetailAccIdent)
-                        A.BeginInvoke(Sub()
-                                          A.cmdIns.PerformClick()
-                                          A.cmdExit.PerformClick()
-                                      End Sub)
-                    ElseIf TypeOf D Is frmDetailAcc Then
-                        Dim E = CType(D, frmDetailAcc)
-                        E.DetailAccCode.Text = "93001"
-                        E.DetailAccDesc.Text = "پيمانكار ساختمان"
-                        E.cmdOk.PerformClick()
-                    End If
-                End Sub)
-            Assert.Empty(Shown)
-            Assert.Equal("پيمانكار ساختمان|93", String.Join("|", SQLLib.SelectX("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 93001").Rows(0).ItemArray))
-        End Sub)
+        FreshDbJobsTests.NewClass(93, "پيمانكاران", 1, 93001, "پيمانكار ساختمان")
+        Assert.Equal("پيمانكاران", CStr(TestDb.Scalar("Select ClassDesc From A_DetailClass Where ClassCode = 93")))
+        Assert.Equal("پيمانكار ساختمان|93", String.Join("|", SQLLib.SelectX("Select DetailAccDesc, DetailClass From A_DetailAccIdent Where DetailAccCode = 93001").Rows(0).ItemArray))
         SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 93001")
         SQLLib.ExecuteX("Delete From A_DetailClass Where ClassCode = 93")
     End Sub

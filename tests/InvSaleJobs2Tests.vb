@@ -12,12 +12,11 @@ Public Class InvSaleJobs2Tests
     <Fact>
     Public Sub InvoiceCreditDaysShowWhatIsCollectedAndWhatRemains()
         Dim Due = "1405/02/08"
+        FreshDbJobsTests.Classed(9181, "مشتريان پخش", 2)
         Ui.Run(Sub()
-                   TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
                                    " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181" &
-                                   " Delete From I_UserTypeDetailClassAllow Where ClassCode = 9181 Delete From A_DetailClass Where ClassCode = 9181" &
-                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9181, N'مشتريان پخش', 2)" &
+                                   " Delete From I_UserTypeDetailClassAllow Where ClassCode = 9181" &
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 9181, 1 From Z_Systems" &
                                    " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass, GroupId) Select 91801, N'فروشگاه البرز', 9181, groupId From A_detailGroup Where groupCode = 9181" &

@@ -172,11 +172,8 @@ Public Class InvSaleJobsTests
     ' customer's details are written; a second save updates them.
     <Fact>
     Public Sub BranchCustomerIsSavedAsDetailAccountWithItsDetails()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9171 Delete From A_DetailAccIdent Where DetailAccCode = 9171 Delete From A_DetailClass Where ClassCode = 9171" &
-                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9171, N'مشتريان شعب', 2)")
-               End Sub)
+        FreshDbJobsTests.Classed(9171, "مشتريان شعب", 2)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9171 Delete From A_DetailAccIdent Where DetailAccCode = 9171"))
         Dim Shown = Opened("فروش", "اطلاعات تكميلي مشتریان شعب",
                            Sub(F)
                                Dim L = CType(F, Sale.frmCompanyLimit)

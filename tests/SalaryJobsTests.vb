@@ -229,17 +229,16 @@ Public Class SalaryJobsTests
     End Sub
 
     ' A person without order, and the order type, job, unit and cost centre an order names (entered on their own screens).
-    Private Shared Sub OrderBases(ByVal Pcode As Integer)
+    Friend Shared Sub OrderBases(ByVal Pcode As Integer)
         SQLLib.ExecuteX("Delete From P_Personel Where Pcode = " & Pcode & " Delete From P_SalaryOrderLast Where Pcode = " & Pcode & " Delete From P_PreSalaryOrder Where Pcode = " & Pcode &
             " Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (" & Pcode & ", N'رضا', N'نوري', 0, 0, 1) " &
             "Delete From P_Base Where BaseType In (2, 4) And BaseCode = 9954 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9954, N'استخدام') " &
-            "Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (4, 9954, N'حسابدار') Delete From P_Chart Where DepCode = 9954 Insert Into P_Chart (DepCode, DepDesc) Values (9954, N'مالي') " &
-            "Delete From A_DetailClass Where ClassCode = 9954 Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9954, N'مراكز هزينه', 7) " &
-            "Delete From A_DetailAccIdent Where DetailAccCode = 9954 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9954, N'اداري', 9954)")
+            "Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (4, 9954, N'حسابدار') Delete From P_Chart Where DepCode = 9954 Insert Into P_Chart (DepCode, DepDesc) Values (9954, N'مالي')")
+        If CInt(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 9954")) = 0 Then FreshDbJobsTests.NewClass(9954, "مراكز هزينه", 7, 9954, "اداري")
     End Sub
 
     ' Types an order for the person into the order screen and saves it.
-    Private Shared Sub TypeOrder(ByVal F As Form, ByVal Pcode As String)
+    Friend Shared Sub TypeOrder(ByVal F As Form, ByVal Pcode As String)
         Click(F, "m_new")
         Enter(F, "Pcode", Pcode)
         CType(Box(F, "idOrderType"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9954"))

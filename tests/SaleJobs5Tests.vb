@@ -76,10 +76,9 @@ Public Class SaleJobs5Tests
     ' details and his detail account and clears the form.
     <Fact>
     Public Sub BranchCustomerIsShownByItsCodeThenDeleted()
+        FreshDbJobsTests.Classed(9852, "مشتريان شعب غرب", 2)
         Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9852 Delete From A_DetailAccIdent Where DetailAccCode = 9852 Delete From A_DetailClass Where ClassCode = 9852" &
-                                   " Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (9852, N'مشتريان شعب غرب', 2)" &
+                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9852 Delete From A_DetailAccIdent Where DetailAccCode = 9852" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9852, N'داروخانه آزمون', 9852)" &
                                    " Insert Into CompanyPersonIdent (CompanyCode, Manager, Tel, pType) Values (9852, N'احمدي', N'02166660000', 9852)")
                End Sub)

@@ -15,9 +15,9 @@ Public Class ZenriRiaJobs2Tests
                                    " Delete From CompanyPersonIdent Where CompanyCode = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
                End Sub)
         J.Parties()
+        FreshDbJobsTests.Classed(95, "تامين كنندگان پخش", 11)
         Ui.Run(Sub()
-                   SQLLib.ExecuteX("If Not Exists (Select 1 From A_DetailClass Where ClassCode = 95) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'تامين كنندگان پخش', 11)" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9411)" &
+                   SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9411)" &
                                    " Insert Into GoodGroup (GID, GName, Capacity) Values (9411, N'گروه پخش', 9411) Update Good Set GID = 9411, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " If Not Exists (Select 1 From GoodCategory Where CatCode = 11) Insert Into GoodCategory (CatCode, CatName) Values (11, N'محصولات')" &
                                    " Update GoodCategory Set CatclassCode = 1 Where CatCode = 11 And CatclassCode Is Null" &

@@ -128,10 +128,10 @@ Public Class ZenriRiaJobs3Tests
     ' voucher types screen keeps it.
     Private Shared Sub SuppliedAndInvoiced()
         NoReceipt()
+        FreshDbJobsTests.Classed(95, "تامين كنندگان پخش", 11)
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 9431) Delete From GoodRecDlvH Where RDType = 1 And RDNo = 9431" &
                                      " Delete From GoodPriceType Where PId = 9431 Delete From GoodPriceTypeH Where PId = 9431 Delete From GoodGroup Where GID = 9431" &
                                      " Delete From CompanyPersonIdent Where CompanyCode = 9431 Delete From A_DetailAccIdent Where DetailAccCode = 9431 Delete From GoodRDType Where RecDlvType = 1803" &
-                                     " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 95) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (95, N'تامين كنندگان پخش', 11)" &
                                      " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9431, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9431)" &
                                      " Insert Into GoodGroup (GID, GName, Capacity) Values (9431, N'گروه پخش', 9431) Update Good Set GID = 9431, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
                                      " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1803, N'حواله فروش پخش', 2)" &

@@ -7,6 +7,7 @@ Imports ZenriRia.DistributionSystem.Sales
 Public Class ZenriRiaJobsTests
     ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups).
     Friend Shared Sub Parties()
+        FreshDbJobsTests.Classed(94, "مشتريان پخش", 2)
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From FactItem1 Where Exists (Select 1 From Fact f Where f.TypeNo = FactItem1.TypeNo And f.FinancYear = FactItem1.FinancYear And f.FactNo = FactItem1.FactNo And f.DetailCode1 = 9401)" &
@@ -15,7 +16,6 @@ Public Class ZenriRiaJobsTests
                                    " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where DetailCode = 9401) Delete From GoodRecDlvH Where DetailCode = 9401" &
                                    " Delete From S_ProhibitGoodRet Where GoodCode In (N'Z9401', N'Z9402') Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
-                                   " If Not Exists (Select 1 From A_DetailClass Where ClassCode = 94) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (94, N'مشتريان پخش', 2)" &
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري پخش', 94) Insert Into CompanyPersonIdent (CompanyCode) Values (9401)" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'ويزيتور پخش')" &
@@ -148,11 +148,11 @@ Public Class ZenriRiaJobsTests
     End Sub
 
     ' The customer entry the list's button opened (a window of its own): code, name, class and one particular typed, then saved.
-    Private Shared Sub EnterCustomer(ByVal Code As String, ByVal Name As String, ByVal Field As String, ByVal Value As String)
+    Friend Shared Sub EnterCustomer(ByVal Code As String, ByVal Name As String, ByVal Field As String, ByVal Value As String, Optional ByVal Cls As Integer = 94)
         Dim E = Application.OpenForms.OfType(Of FrmCustomerEntry).Single
         If Code <> "" Then
             CType(Members.Field(E, "txtCode"), TextBox).Text = Code : CType(Members.Field(E, "txtName"), TextBox).Text = Name
-            CType(Members.Field(E, "cmbClass"), ComboBox).SelectedValue = 94
+            CType(Members.Field(E, "cmbClass"), ComboBox).SelectedValue = Cls
         End If
         CType(Members.Field(E, "fields"), DataTable).Select("Field = '" & Field & "'")(0)("Value") = Value
         Assert.Empty(Dialogs.Answering(Sub() Btn(E, "ثبت").PerformClick()))
