@@ -278,13 +278,13 @@ Public Class AssetJobsTests
     <Fact>
     Public Sub InvoiceCreditDaysAreSetPerCustomerAndGood()
         FreshDbJobsTests.Classed(95, "مشتريان آزمون", 2)
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inv_GoodPersonCredit Delete From A_DetailAccIdent Where DetailAccCode In (9501, 9502)" &
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inv_GoodPersonCredit Delete From A_DetailAccIdent Where DetailAccCode In (9501, 9502) Delete From CompanyPersonIdent Where CompanyCode In (9501, 9502)" &
                                      " Delete From Good Where GoodCode In (N'95001', N'95002') Delete From GoodGroup Where GID = 95" &
-                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9501, N'مشتري الف', 95)" &
-                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9502, N'مشتري ب', 95)" &
                                      " Insert Into GoodGroup (GID, GCode, GName) Values (95, N'95', N'گروه آزمون')" &
                                      " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'95001', N'كالاي الف', 1, 95)" &
                                      " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'95002', N'كالاي ب', 1, 95)"))
+        FreshDbJobsTests.NewCustomer(9501, "مشتري الف", 95)
+        FreshDbJobsTests.NewCustomer(9502, "مشتري ب", 95)
         Screen("اموال", "تعيين مدت اعتبار فاکتور ...", Sub(F)
             Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxCredit")
             Box(Of ComboBox)(F, "cmbDetailClass").SelectedValue = 95

@@ -44,6 +44,15 @@ Public Class FreshDbJobsTests
         If CInt(TestDb.Scalar("Select Count(*) From A_DetailClass Where ClassCode = " & Code)) = 0 Then NewClass(Code, Desc, Kind)
     End Sub
 
+    ' Customer Code (Name) of class Cls entered on 011's "تعریف مشتریان".
+    Friend Shared Sub NewCustomer(ByVal Code As Integer, ByVal Name As String, ByVal Cls As Integer)
+        ZenriRiaJobsTests.Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
+            Sub(H)
+                ZenriRiaJobsTests.Click(H, "radMenuItem2")
+                ZenriRiaJobsTests.EnterCustomer(CStr(Code), Name, "Tel", "021", Cls)
+            End Sub)
+    End Sub
+
     ' Class Code ticked for admin's user type in the sales system on "طبقات تفصيل مجاز انواع كاربر".
     Friend Shared Sub Allow(ByVal Code As Integer)
         AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز انواع كاربر", Sub(F)
@@ -59,12 +68,10 @@ Public Class FreshDbJobsTests
     Public Sub CustomerClassAndTwoCustomersAreEnteredAndListed()
         NewClass(9311, "مشتريان شمال", 2)
         Allow(9311)
+        NewCustomer(9312, "فروشگاه علي", 9311)
+        NewCustomer(9313, "فروشگاه رضا", 9311)
         ZenriRiaJobsTests.Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
             Sub(H)
-                For Each C In {"9312|فروشگاه علي", "9313|فروشگاه رضا"}
-                    ZenriRiaJobsTests.Click(H, "radMenuItem2")
-                    ZenriRiaJobsTests.EnterCustomer(C.Split("|"c)(0), C.Split("|"c)(1), "Tel", "021", 9311)
-                Next
                 Dialogs.Answering(Sub() ZenriRiaJobsTests.Click(H, "radMenuItem1"))
                 Dim G = CType(Members.Field(H, "gridBatch"), Janus.Windows.GridEX.GridEX)
                 Assert.Equal({"9311 9312 فروشگاه علي", "9311 9313 فروشگاه رضا"}, Enumerable.Range(0, G.RowCount).Select(Function(I) String.Format("{0} {1} {2}",

@@ -77,11 +77,15 @@ Public Class SaleJobs5Tests
     <Fact>
     Public Sub BranchCustomerIsShownByItsCodeThenDeleted()
         FreshDbJobsTests.Classed(9852, "مشتريان شعب غرب", 2)
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9852 Delete From A_DetailAccIdent Where DetailAccCode = 9852" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9852, N'داروخانه آزمون', 9852)" &
-                                   " Insert Into CompanyPersonIdent (CompanyCode, Manager, Tel, pType) Values (9852, N'احمدي', N'02166660000', 9852)")
-               End Sub)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From CompanyPersonIdent Where CompanyCode = 9852 Delete From A_DetailAccIdent Where DetailAccCode = 9852"))
+        MainTests.FromRibbon("فروش", "اطلاعات تكميلي مشتریان شعب",
+                             Sub(F)
+                                 Dim L = CType(F, Sale.frmCompanyLimit)
+                                 L.detailClass.SelectedValue = 9852
+                                 L.CompanyCode.Text = "9852" : L.DetailAccDesc.Text = "داروخانه آزمون"
+                                 L.Manager.Text = "احمدي" : L.Tel.Text = "02166660000"
+                                 Assert.Empty(Dialogs.Answering(Sub() L.cmdSave.PerformClick()).Where(Function(M) Not M.Contains("ثبت")))
+                             End Sub)
         MainTests.FromRibbon("فروش", "اطلاعات تكميلي مشتریان شعب",
                              Sub(F)
                                  Dim L = CType(F, Sale.frmCompanyLimit)

@@ -17,7 +17,6 @@ Public Class ZenriRiaJobsTests
                                    " Delete From S_ProhibitGoodRet Where GoodCode In (N'Z9401', N'Z9402') Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري پخش', 94) Insert Into CompanyPersonIdent (CompanyCode) Values (9401)" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'ويزيتور پخش')" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)" &
@@ -25,6 +24,7 @@ Public Class ZenriRiaJobsTests
                                    " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)" &
                                    " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 2 And TypeNo = 1810) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (2, 1810, 1)")
                End Sub)
+        FreshDbJobsTests.NewCustomer(9401, "مشتري پخش", 94)
     End Sub
 
     Friend Shared Function Rows(ByVal Sql As String) As String()
