@@ -29,13 +29,13 @@ Public Class InvAccCostingTests
                                      " While @I Is Not Null Begin Exec INA_spDeleteDocWithIdRD @I Select @I = Min(idEstDoc) From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " End"))
     End Sub
 
-    ' Clicks a button of the inventory-accounting tab and hands the screen it opened (inside or outside the MDI window) to Check.
-    Friend Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T))
+    ' Clicks a button of the inventory-accounting tab (or of Tab) and hands the screen it opened (inside or outside the MDI window) to Check.
+    Friend Shared Sub FromRibbon(Of T As Form)(ByVal Button As String, ByVal Check As Action(Of T), Optional ByVal Tab As String = "حسابداري انبار")
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
                        Dialogs.Answering(Sub() M.Show())
-                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(Tb) Tb.Text = "حسابداري انبار").Groups(0).Items.
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(Tb) Tb.Text = Tab).Groups(0).Items.
                                  Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = Button)
                        Dim Shown As Boolean
                        Assert.Empty(Dialogs.Answering(Of Errdlg)(Sub() Btn.PerformClick(), Sub(D)

@@ -54,7 +54,7 @@ Public Class ZenriRiaJobs3Tests
     End Sub
 
     ' A grid's rows as the named cells' values (amounts to two places) joined by spaces.
-    Private Shared Function Lines(ByVal G As Janus.Windows.GridEX.GridEX, ParamArray Cols() As String) As String()
+    Friend Shared Function Lines(ByVal G As Janus.Windows.GridEX.GridEX, ParamArray Cols() As String) As String()
         Return Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", Cols.Select(Function(C) G.GetRow(I).Cells(C).Value).Select(Function(V) Convert.ToString(If(TypeOf V Is Double, Math.Round(CDbl(V), 2), V))))).ToArray
     End Function
 
@@ -126,7 +126,7 @@ Public Class ZenriRiaJobs3Tests
     ' 9401's invoice (3 x Z9401 for 3000, 2 x Z9402 for 4000) with its goods in group 9431 of supplier 9431 (class 95), priced on the price list from
     ' 1405/01/01 (buying 800 / 1600, selling 1000 / 2000), 10 x Z9401 received at centre 1 before it; the sale delivery's type (1803) defined, as the
     ' voucher types screen keeps it.
-    Private Shared Sub SuppliedAndInvoiced()
+    Friend Shared Sub SuppliedAndInvoiced()
         NoReceipt()
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 9431) Delete From GoodRecDlvH Where RDType = 1 And RDNo = 9431" &
                                      " Delete From GoodPriceType Where PId = 9431 Delete From GoodPriceTypeH Where PId = 9431 Delete From GoodGroup Where GID = 9431" &

@@ -821,6 +821,7 @@ Partial Class frmSaleMan
         'TlbmnuRepSale
         '
         Me.TlbmnuRepSale.Items.Add(Me.Tlb1)
+        Me.TlbmnuRepSale.Items.Add(Me.TlbSalesReps)
         Me.TlbmnuRepSale.Name = "TlbmnuRepSale"
         Me.TlbmnuRepSale.SmallImage = CType(resources.GetObject("TlbmnuRepSale.SmallImage"), System.Drawing.Image)
         Me.TlbmnuRepSale.Text = "فروش"
@@ -834,6 +835,8 @@ Partial Class frmSaleMan
         'TlbmnuRepSupp
         '
         Me.TlbmnuRepSupp.Items.Add(Me.Tlb11)
+        Me.TlbmnuRepSupp.Items.Add(Me.TlbRptTotalSupplier)
+        Me.TlbmnuRepSupp.Items.Add(Me.TlbRptSalesFactOverSupplier)
         Me.TlbmnuRepSupp.Name = "TlbmnuRepSupp"
         Me.TlbmnuRepSupp.SmallImage = CType(resources.GetObject("TlbmnuRepSupp.SmallImage"), System.Drawing.Image)
         Me.TlbmnuRepSupp.Text = "خرید"

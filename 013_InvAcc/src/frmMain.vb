@@ -91,6 +91,7 @@ Public Class frmMain
 5|داشبوردها|Inv|Inv.frmManDashboard|OutCall()
 5|معرفي خدمات|Inv|Inv.frmServices|
 5|اصلاح موجودي لحظه اي|Inv|Inv.frmStockMod|
+5|مدیریت فروش|Inv|Inv.frmSaleMan|!
 1|فرم معرفي حسابها|Sale|Sale.frmAccDefinition|
 1|نمودار درختي حسابها|Sale|Sale.frmAccTree|
 1|اطلاعات تكميلي مشتریان شعب|Sale|Sale.frmCompanyLimit|
