@@ -143,7 +143,7 @@ Public Class ZenriRiaJobs3Tests
     End Sub
 
     ' Report Button of the "پخش" tab over the working day: its dates set, any other input given by Input, "show" (btnOk) clicked without a message; then Check.
-    Private Shared Sub Report(Of T As Form)(ByVal Button As String, ByVal Input As Action(Of T), ByVal Check As Action(Of T))
+    Friend Shared Sub Report(Of T As Form)(ByVal Button As String, ByVal Input As Action(Of T), ByVal Check As Action(Of T))
         J.Screen(Of T)(Button,
             Sub(R)
                 For Each D In {"startdate", "enddate"}
@@ -156,7 +156,7 @@ Public Class ZenriRiaJobs3Tests
             End Sub)
     End Sub
 
-    Private Shared Function Grid(ByVal F As Form, ByVal Name As String) As Janus.Windows.GridEX.GridEX
+    Friend Shared Function Grid(ByVal F As Form, ByVal Name As String) As Janus.Windows.GridEX.GridEX
         Return CType(Members.Field(F, Name), Janus.Windows.GridEX.GridEX)
     End Function
 

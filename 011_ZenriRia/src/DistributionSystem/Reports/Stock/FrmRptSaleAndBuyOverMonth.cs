@@ -175,7 +175,7 @@ group by f.GoodCode,f.month) tt inner join Good g on g.GoodCode=tt.GoodCode
    INNER JOIN dbo.GoodGroup t2 ON g.GId=t2.GId and g.CatCode=11
    WHERE g.CatCode=11 " + filter + @"
    group by  tt.GoodCode,g.GoodName) t1 full outer join
-   (select aa.GoodCode,gg.GoodName,
+   (select aa.GoodCode,g.GoodName,
 sum(case aa.RDMonth when 1 then AmountBuy else 0 end)Amount01,
 sum(case aa.RDMonth when 1 then PriceBuy else 0 end)Price01,
 sum(case aa.RDMonth when 2 then AmountBuy else 0 end)Amount02,
@@ -213,10 +213,10 @@ FROM GoodRecDlvV G
 	 -- (g.RDDate between 16072 and 16438) and
 rdclasscode in ( 1,2) 
 	  group by  G.GoodCode, g.RDMonth) aa
-	  inner join Good gg on gg.GoodCode=aa.GoodCode
-	   INNER JOIN dbo.GoodGroup t2 ON gg.GId=t2.GId and gg.CatCode=11 
-   WHERE gg.CatCode=11  " + filter + @"
-	  group by aa.GoodCode,gg.GoodName)t2 on t1.GoodCode=t2.GoodCode ");
+	  inner join Good g on g.GoodCode=aa.GoodCode
+	   INNER JOIN dbo.GoodGroup t2 ON g.GId=t2.GId and g.CatCode=11 
+   WHERE g.CatCode=11  " + filter + @"
+	  group by aa.GoodCode,g.GoodName)t2 on t1.GoodCode=t2.GoodCode ");
 
 			// Restores the cursor only after the grid has been bound.
 			Cursor.Current = Cursors.Default;
