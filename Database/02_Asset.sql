@@ -247,12 +247,14 @@ GO
 -- A receipt gives its supplier (sccj, sccjDesc), date (ccrq) and the use state naming the warehouse; a delivery its cost centre (sccj, which the screen moves
 -- to sybm), date (ccrq, moved to rzrq) and the use state in use. Cost is the line's unit price (0 until the line is priced: no purchase invoice yet).
 -- @SysCode is the asking system (the asset screens pass 20, the accounting): tempdocno/docyear give the voucher the warehouse issued for the receipt or delivery.
+-- frmImportData reads five more of a delivery: its voucher as the use voucher (tempdocnouse/docyearuse), its receiver (detailcode/detailcodedesc) and a scrap value of 0 (valdispose).
 CREATE FUNCTION dbo.As_fnImportFromInvRec (@SysCode int, @RDType int, @FromDate int, @ToDate int)
 RETURNS @T TABLE (
     bh nvarchar(50), mc nvarchar(200), xh nvarchar(100), zclb nvarchar(100), gbbh nvarchar(30), xxpz nvarchar(200), sccj nvarchar(200), sccjDesc nvarchar(200),
     ccrq nvarchar(10), zjfs nvarchar(100), sybm nvarchar(100), syqk nvarchar(100), cfdd nvarchar(100), bgry nvarchar(100), rzrq nvarchar(10), sl float, dw nvarchar(30),
     dj float, zcyz float, ljzj float, zcjz float, jczl float, zjff nvarchar(100), nx int, djrq nvarchar(10), djr nvarchar(100),
-    tempdocno int, docyear int, rdno int, invname nvarchar(200), rdnouse int, yearrdnouse int
+    tempdocno int, docyear int, rdno int, invname nvarchar(200), rdnouse int, yearrdnouse int,
+    tempdocnouse int, docyearuse int, detailcode int, detailcodedesc nvarchar(200), valdispose float
 )
 AS
 BEGIN
@@ -283,7 +285,9 @@ BEGIN
         CASE WHEN @RDType = 1 THEN '' ELSE ISNULL(h.RecDeliver, '') END, CASE WHEN @RDType = 1 THEN '' ELSE dbo.NtoD(h.RDDate) END, 1, g.CountUnit,
         ISNULL(d.Fee, 0), ISNULL(d.Fee, 0), 0, ISNULL(d.Fee, 0), 0, '', 0, '', '',
         h.AutoDocNo, CAST(h.FinancYear AS int), CASE WHEN @RDType = 1 THEN d.RDNo ELSE d.BaseNo END, i.InvName,
-        CASE WHEN @RDType = 1 THEN NULL ELSE d.RDNo END, CASE WHEN @RDType = 1 THEN NULL ELSE CAST(d.FinancYear AS int) END
+        CASE WHEN @RDType = 1 THEN NULL ELSE d.RDNo END, CASE WHEN @RDType = 1 THEN NULL ELSE CAST(d.FinancYear AS int) END,
+        CASE WHEN @RDType = 2 THEN h.AutoDocNo END, CASE WHEN @RDType = 2 THEN CAST(h.FinancYear AS int) END, CASE WHEN @RDType = 2 THEN h.DetailCode END,
+        CASE WHEN @RDType = 2 THEN a.DetailAccDesc END, 0
     FROM (SELECT x.RD_UID, ROW_NUMBER() OVER (ORDER BY xi.InvName, xd.FinancYear, xd.RDNo, xd.ItemRow, xd.RD_UID, x.UnitNo) AS k
           FROM @U x JOIN GoodRecDlv xd ON xd.RD_UID = x.RD_UID JOIN Inventory xi ON xi.InvCode = xd.InvCode) u
     JOIN GoodRecDlv d ON d.RD_UID = u.RD_UID JOIN GoodRecDlvH h ON h.idRD = d.idRD JOIN Inventory i ON i.InvCode = h.InvCode

@@ -24,7 +24,7 @@ Public Class AssetJobs4Tests
     End Function
 
     ' A voucher of warehouse 1 made on 013's receipt (delivery) screen with lines (good, quantity, unit price; price "" leaves it unpriced); returns its number.
-    Private Shared Function Voucher(ByVal Button As String, ByVal ParamArray Lines As String()) As String
+    Friend Shared Function Voucher(ByVal Button As String, ByVal ParamArray Lines As String()) As String
         Dim No = ""
         MainTests.FromRibbon("حسابداري انبار", Button, Sub(F)
             Dim G = CType(F, InvAcc.frmGoodInOut)
@@ -46,7 +46,7 @@ Public Class AssetJobs4Tests
     End Function
 
     ' A receipt of two computers priced and a printer not priced yet (no purchase invoice) is listed on the receipts' import screen, one row per unit
-    ' on the next plates; all three moved to the destination and taken in: the computers become assets in the warehouse, the printer (pink) is not saved.
+    ' on the next plates; all three moved to the destination (the columns it lacks hidden) and taken in: the computers become assets in the warehouse, the printer (pink) is not saved.
     ' Loaded again, only the printer is left.
     <Fact>
     Public Sub ReceiptUnitsAreTakenInAsAssetsOnNewPlates()
@@ -62,6 +62,11 @@ Public Class AssetJobs4Tests
             Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbInvImport")))
             Dim Listed = Function() Enumerable.Range(0, Src.Rows).Select(Function(R) String.Join(" ", {1, 2, 5, 12, 16, 19, 29}.Select(Function(C) Src.get_TextMatrix(R, C)))).ToArray
             Assert.Equal({"1 رايانه روميزي 96010001 انبار 1 15000000 " & RNo, "2 رايانه روميزي 96010001 انبار 1 15000000 " & RNo, "3 چاپگر ليزري 96010002 انبار 1 0 " & RNo}, Listed())
+            ' the five columns frmImportData reads (use voucher, receiver, scrap value), which the destination lacks, hidden with Ctrl+D
+            For C = Src.Cols - 5 To Src.Cols - 1
+                Src.Col = C
+                Members.Invoke(Src, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.D))
+            Next
             Src.Select(0, 1, Src.Rows - 1, Src.Cols - 1, True)
             Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbValid")))
             Assert.Equal({"1", "2", "3"}, Enumerable.Range(1, Dst.Rows.Count - 1).Select(Function(R) CStr(Dst(R, 1))).ToArray)
