@@ -110,6 +110,13 @@ INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUE
 INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (16, 'jczl', N'نرخ', 60, 1)
 INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (17, 'sccjDesc', N'تامین کننده', 120, 1)
 INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (18, 'memo', N'توضیحات', 150, 0)
+-- The further columns of frmImportData's grid, which its panel fills and its save reads (hidden until shown on the column screen).
+INSERT INTO As_DataGridViewList (sortno, filedName, title, width, visible) VALUES (19, 'xxpz', N'جزئیات پیکربندی', 100, 0), (20, 'sccj', N'کد شرکت', 80, 0),
+    (21, 'ccrq', N'تاریخ خرید/تولید', 80, 0), (22, 'zjfs', N'نوع خرید', 80, 0), (23, 'syqk', N'نوع مصرف', 80, 0), (24, 'rzrq', N'تاریخ بهره برداری', 80, 0),
+    (25, 'dj', N'فی خرید', 100, 0), (26, 'djrq', N'تاریخ ثبت', 80, 0), (27, 'djr', N'ثبت کننده', 80, 0), (28, 'tempdocno', N'شماره سند خرید', 80, 0),
+    (29, 'docyear', N'سال سند خرید', 60, 0), (30, 'rdno', N'شماره رسید', 80, 0), (31, 'invname', N'انبار', 100, 0), (32, 'tempdocnouse', N'شماره سند مصرف', 80, 0),
+    (33, 'docyearuse', N'سال سند مصرف', 60, 0), (34, 'detailcode', N'کد تحویل گیرنده', 80, 0), (35, 'detailcodedesc', N'نام تحویل گیرنده', 120, 0),
+    (36, 'rdnouse', N'شماره حواله مصرف', 80, 0), (37, 'yearrdnouse', N'سال حواله مصرف', 60, 0), (38, 'valdispose', N'ارزش اسقاط', 100, 0)
 GO
 -- The asset system's automatic accounting documents (system 15), as the asset screens post them.
 -- @Mode 0 posts, 1 posts the reverse (a return), 2 deletes the disposal document of @bh and puts the asset back.
@@ -247,7 +254,7 @@ GO
 -- A receipt gives its supplier (sccj, sccjDesc), date (ccrq) and the use state naming the warehouse; a delivery its cost centre (sccj, which the screen moves
 -- to sybm), date (ccrq, moved to rzrq) and the use state in use. Cost is the line's unit price (0 until the line is priced: no purchase invoice yet).
 -- @SysCode is the asking system (the asset screens pass 20, the accounting): tempdocno/docyear give the voucher the warehouse issued for the receipt or delivery.
--- frmImportData reads five more of a delivery: its voucher as the use voucher (tempdocnouse/docyearuse), its receiver (detailcode/detailcodedesc) and a scrap value of 0 (valdispose).
+-- frmImportData reads five more of a delivery: its voucher, once issued, as the use voucher (tempdocnouse/docyearuse), its receiver (detailcode/detailcodedesc) and a scrap value of 0 (valdispose).
 CREATE FUNCTION dbo.As_fnImportFromInvRec (@SysCode int, @RDType int, @FromDate int, @ToDate int)
 RETURNS @T TABLE (
     bh nvarchar(50), mc nvarchar(200), xh nvarchar(100), zclb nvarchar(100), gbbh nvarchar(30), xxpz nvarchar(200), sccj nvarchar(200), sccjDesc nvarchar(200),
@@ -286,7 +293,7 @@ BEGIN
         ISNULL(d.Fee, 0), ISNULL(d.Fee, 0), 0, ISNULL(d.Fee, 0), 0, '', 0, '', '',
         h.AutoDocNo, CAST(h.FinancYear AS int), CASE WHEN @RDType = 1 THEN d.RDNo ELSE d.BaseNo END, i.InvName,
         CASE WHEN @RDType = 1 THEN NULL ELSE d.RDNo END, CASE WHEN @RDType = 1 THEN NULL ELSE CAST(d.FinancYear AS int) END,
-        CASE WHEN @RDType = 2 THEN h.AutoDocNo END, CASE WHEN @RDType = 2 THEN CAST(h.FinancYear AS int) END, CASE WHEN @RDType = 2 THEN h.DetailCode END,
+        CASE WHEN @RDType = 2 THEN h.AutoDocNo END, CASE WHEN @RDType = 2 AND h.AutoDocNo > 0 THEN CAST(h.FinancYear AS int) END, CASE WHEN @RDType = 2 THEN h.DetailCode END,
         CASE WHEN @RDType = 2 THEN a.DetailAccDesc END, 0
     FROM (SELECT x.RD_UID, ROW_NUMBER() OVER (ORDER BY xi.InvName, xd.FinancYear, xd.RDNo, xd.ItemRow, xd.RD_UID, x.UnitNo) AS k
           FROM @U x JOIN GoodRecDlv xd ON xd.RD_UID = x.RD_UID JOIN Inventory xi ON xi.InvCode = xd.InvCode) u
