@@ -81,7 +81,7 @@ Public Class AssetJobsTests
     End Function
 
     ' The asset class of the test, as frmBaseSort/frmBaseEdit save it under a group of classes.
-    Private Shared Sub ClassSeeded(ByVal Name As String, ByVal Method As String, ByVal Life As Integer, ByVal Rate As Integer)
+    Friend Shared Sub ClassSeeded(ByVal Name As String, ByVal Method As String, ByVal Life As Integer, ByVal Rate As Integer)
         SQLLib.ExecuteX("Delete From As_BaseZclb Where zclb = N'" & Name & "'" &
                         " Insert Into As_BaseZclb (secondID, zclb, firstID) Select 9, N'گروه آزمون', 0 Where Not Exists (Select 1 From As_BaseZclb Where zclb = N'گروه آزمون')" &
                         " Insert Into As_BaseZclb (secondID, zclb, firstID, asset, disposetotal, disposecost, clrAst, saleAst, modAst, zjff, nx, jczl) Select 1, N'" & Name & "', ID, 12101, 12201, 81201, 81301, 61201, 12301, N'" & Method & "', " & Life & ", " & Rate & " From As_BaseZclb Where zclb = N'گروه آزمون'")

@@ -162,7 +162,7 @@ Namespace Asset.BaseClass
         End Function
 
         Private Shared ReadOnly ZcCols() As String = {"bh", "mc", "xh", "zclb", "gbbh", "xxpz", "sccj", "sccjDesc", "ccrq", "zjfs", "sybm", "syqk", "cfdd", "bgry", "rzrq", "sl", "dw", "dj", "zcyz", "ljzj", "zcjz", "jczl", "zjff", "nx", "djrq", "djr",
-            "DetailCode", "tempdocno", "docyear", "rdno", "invname", "tempdocnouse", "docyearuse", "rdnouse", "yearrdnouse", "idAutoDocBuy", "idAutoDocUse", "Tax", "memo"}
+            "DetailCode", "tempdocno", "docyear", "rdno", "invname", "tempdocnouse", "docyearuse", "rdnouse", "yearrdnouse", "idAutoDocBuy", "idAutoDocUse", "Tax", "memo", "valdispose"}
 
         ' Dates are kept as day numbers; the screens give them as text.
         Private Function Dn(ByVal D As String) As Integer
@@ -171,7 +171,7 @@ Namespace Asset.BaseClass
 
         Private Function ZcValues(ByVal Z As cZcMain) As Object()
             Return New Object() {Z.BH, Z.MC, Z.XH, Z.Zclb, Z.Gjbh, Z.Xxpz, Z.Sccj, Z.SccjDesc, Dn(Z.Ccrq), Z.Zjfs, Z.Sybm, Z.Syqk, Z.Cfdd, Z.Bgry, Dn(Z.Rzrq), Z.SL, Z.DW, Z.DJ, Z.YZ, Z.Ljzj, Z.JZ, Z.Jczl, Z.Zjff, Z.Nx, Dn(Z.Login), Z.Loginer,
-                Z.DetailCode, Z.tempdocno, Z.docyear, Z.rdno, Z.invname, Z.tempdocnouse, Z.docyearuse, Z.rdnoUse, Z.yearrdnoUse, Z.idAutoDocBuy, Z.idAutoDocUse, Z.Tax, Z.Memo}
+                Z.DetailCode, Z.tempdocno, Z.docyear, Z.rdno, Z.invname, Z.tempdocnouse, Z.docyearuse, Z.rdnoUse, Z.yearrdnoUse, Z.idAutoDocBuy, Z.idAutoDocUse, Z.Tax, Z.Memo, Z.ValDispose}
         End Function
 
         Public Function InsertZcMainWithTrans(ByVal Z As cZcMain, ByVal Trans As SqlTransaction) As Integer

@@ -79,7 +79,7 @@ Namespace Asset.Equipment
             Z.JZ = Val(V("zcjz")) : Z.Zjff = V("zjff") : Z.Nx = Val(V("nx")) : Z.Jczl = Val(V("jczl")) : Z.rdno = Val(V("rdno")) : Z.tempdocno = Val(V("tempdocno"))
             Z.docyear = V("docyear") : Z.Memo = V("memo") : Z.Login = V("djrq") : Z.Loginer = V("djr") : Z.DetailCode = V("DetailCode") : Z.invname = V("invname")
             Z.tempdocnouse = Val(V("tempdocnouse")) : Z.docyearuse = V("docyearuse") : Z.rdnoUse = Val(V("rdnouse")) : Z.yearrdnoUse = Val(V("yearrdnouse"))
-            Z.idAutoDocBuy = Val(V("idAutoDocBuy")) : Z.idAutoDocUse = Val(V("idAutoDocUse")) : Z.Tax = Val(V("Tax"))
+            Z.idAutoDocBuy = Val(V("idAutoDocBuy")) : Z.idAutoDocUse = Val(V("idAutoDocUse")) : Z.Tax = Val(V("Tax")) : Z.ValDispose = Val(V("valdispose"))
             Dim T As SqlClient.SqlTransaction = Pub1.MyCn.BeginTransaction
             If oper.UpdateZcMainWithTrans(Z, T) < 0 Then
                 T.Rollback()
