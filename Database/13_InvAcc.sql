@@ -338,11 +338,12 @@ GO
 -- with the warehouse's detail account) against the category's counter account (DivAstCode, with the voucher's detail account);
 -- a receipt debits stock, a delivery credits it. @DateType 0: date of the last pricing run of its categories (else its own date),
 -- 1: its own date, 2: @DocDate. Refuses a voucher already issued, a line not priced, a category without accounts, a date outside the year.
+-- Without @UserCode (frmDocControl passes none) the voucher is the user's who entered the receipt/delivery.
 CREATE PROCEDURE INA_spDocControlDocGenWithiDRD @FinancYear nvarchar(4), @DateType smallint, @DocDate int, @SysCode smallint, @UserCode int, @idRD int
 AS
 BEGIN
     DECLARE @RDType smallint, @Date int, @Desc nvarchar(500), @OpCode int, @Temp int, @idAutoDoc int, @Err nvarchar(250), @InvDetail int, @Detail int
-    SELECT @RDType = h.RDType, @Date = h.RDDate, @OpCode = t.momOpCode, @InvDetail = i.DetailCode, @Detail = h.DetailCode,
+    SELECT @RDType = h.RDType, @Date = h.RDDate, @OpCode = t.momOpCode, @InvDetail = i.DetailCode, @Detail = h.DetailCode, @UserCode = ISNULL(@UserCode, h.UserCode),
         @Desc = t.RecDlvTypeDsc + N' شماره ' + CAST(h.RDNo AS nvarchar(10)) + N' ' + i.InvName,
         @Err = CASE WHEN h.idEstDoc IS NOT NULL THEN N'سند اين رسيد/تحويل قبلا صادر شده است' END
     FROM GoodRecDlvH h JOIN GoodRDType t ON t.RDType = h.RDType AND t.RecDlvType = h.TypeNo JOIN Inventory i ON i.InvCode = h.InvCode
