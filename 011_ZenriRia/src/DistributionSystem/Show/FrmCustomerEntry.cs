@@ -55,6 +55,7 @@ namespace ZenriRia
                     fields.Rows.Add(c.ColumnName, row.Rows.Count > 0 ? row.Rows[0][c] : DBNull.Value);
             grid.DataSource = fields;
             grid.Columns["Field"].ReadOnly = true;
+            grid.Columns["Value"].SortMode = DataGridViewColumnSortMode.NotSortable;
         }
 
         void Save()
