@@ -426,9 +426,10 @@ Public Class RPJobsTests
     <Fact>
     Public Sub OverdueInvoiceIsListedAndPutInATypeGroup()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 Delete From TypeGroups Where TGCode = 9461 Delete From TypeGroupsAccess Where TGCode = 9461 " &
-                        "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0) " &
-                        "Insert Into TypeGroups (TGCode, TGName) Values (9461, N'پيگيري حقوقي') Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (4, 12, 9461)")
+        SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 " &
+                        "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0)")
+        ZenriRiaJobs6Tests.TypeGroup(9461, "پيگيري حقوقي")
+        ZenriRiaJobs6Tests.TypeGiven(4, 12, 9461)
         FromRibbon("تغییر وضعیت فاکتورها", 0, Sub(G)
             Dim F = CType(G, RP.frmFactsStatus)
             Assert.Empty(Shown(Sub() F.CmdRet.PerformClick()))

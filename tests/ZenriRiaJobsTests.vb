@@ -5,7 +5,7 @@ Imports ZenriRia.DistributionSystem.Sales
 
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
-    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups).
+    ' Customer 9401 of class 94, which admin's user type may see (visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups, entered there with the return receipt type 1810).
     Friend Shared Sub Parties()
         FreshDbJobsTests.Classed(94, "مشتريان پخش", 2)
         Ui.Run(Sub()
@@ -19,11 +19,12 @@ Public Class ZenriRiaJobsTests
                                    " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 94, 1 From Z_Systems s Where Not Exists (Select 1 From I_UserTypeDetailClassAllow a Where a.SysCode = s.SysCode And a.UserTypeCode = 1 And a.ClassCode = 94)" &
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'ويزيتور پخش')" &
                                    " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
-                                   " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)" &
-                                   " If Not Exists (Select 1 From TypeGroups Where TGCode = 1) Insert Into TypeGroups (TGCode, TGName) Values (1, N'نقدي')" &
-                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 1 And TypeNo = 1805) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1)" &
-                                   " If Not Exists (Select 1 From TypeGroupsAccess Where TypeMode = 2 And TypeNo = 1810) Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (2, 1810, 1)")
+                                   " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)")
                End Sub)
+        ZenriRiaJobs6Tests.TypeGroup(1, "نقدي")
+        ZenriRiaJobs6Tests.TypeGiven(1, 1805, 1)
+        ZenriRiaJobs6Tests.ReceiptType(1810, "برگشت از فروش")
+        ZenriRiaJobs6Tests.TypeGiven(2, 1810, 1)
         FreshDbJobsTests.NewCustomer(9401, "مشتري پخش", 94)
     End Sub
 
