@@ -29,7 +29,7 @@ BEGIN
         INSERT INTO #Days (ActionDate) VALUES (@d)
         SET @d = @d + 1
     END
-    SELECT P.Pcode AS PCode, P.Fname + ' ' + P.Lname AS PName, O.DepId, C.DepDesc AS DepName, B.idBase, I.InvCode, I.InvName, D.ActionDate,
+    SELECT P.Pcode AS PCode, P.Fname + ' ' + P.Lname AS Family, O.DepId, C.DepDesc AS DepName, B.idBase, I.InvCode, I.InvName, D.ActionDate,
            dbo.NtoD(D.ActionDate) AS ActionDateStr, ISNULL(S.ShiftTemp, P.ShiftTemp) AS ShiftTemp, B.BaseDesc AS ShiftDesc, B.MinVal, B.Maxval AS MaxVal
     FROM P_Personel P
     JOIN P_SalaryOrderLast O ON O.Pcode = P.Pcode AND O.OrderId = (SELECT MAX(L.OrderId) FROM P_SalaryOrderLast L WHERE L.Pcode = P.Pcode)
