@@ -490,12 +490,12 @@ BEGIN
     DECLARE @Art nvarchar(100), @D float
     SET @Art = N'حقوق ' + CAST(@M AS nvarchar(2)) + N'/' + CAST(@Y AS nvarchar(4))
     INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
-    SELECT A.Ast, NULLIF(F.CostCode, 0), ISNULL(A.DescR, A.FNamef) + N' ' + @Art, CASE WHEN SUM(F.Amount) > 0 THEN ROUND(SUM(F.Amount), 0) ELSE 0 END,
+    SELECT A.Ast, NULLIF(F.CostCode, 0), ISNULL(NULLIF(A.DescR, N''), A.FNamef) + N' ' + @Art, CASE WHEN SUM(F.Amount) > 0 THEN ROUND(SUM(F.Amount), 0) ELSE 0 END,
            CASE WHEN SUM(F.Amount) < 0 THEN ROUND(-SUM(F.Amount), 0) ELSE 0 END
     FROM P_vwFishFields F JOIN p_DSalaryAcc1 A ON A.FName = F.FName AND A.AstGroupCode = F.AstGroupCode
     WHERE F.Yeeaar = @Y AND F.Moonth = @M GROUP BY A.Ast, F.CostCode, A.DescR, A.FNamef
     INSERT INTO P_DDocItemp (AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice)
-    SELECT A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, ISNULL(A.DescR, A.FNamef) + N' ' + @Art,
+    SELECT A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, ISNULL(NULLIF(A.DescR, N''), A.FNamef) + N' ' + @Art,
            CASE WHEN SUM(F.Amount) < 0 THEN ROUND(-SUM(F.Amount), 0) ELSE 0 END, CASE WHEN SUM(F.Amount) > 0 THEN ROUND(SUM(F.Amount), 0) ELSE 0 END
     FROM P_vwFishFields F JOIN p_DSalaryAcc2 A ON A.FName = F.FName
     WHERE F.Yeeaar = @Y AND F.Moonth = @M GROUP BY A.Ast, CASE WHEN F.FName IN (N'Advance', N'NetPay') THEN F.Pcode END, A.DescR, A.FNamef
