@@ -9,8 +9,8 @@ Public Class PersonelJobs3Tests
     End Sub
 
     ' The shift sheet of a warehouse whose detail account is the cost centre of two staff's final orders (class, account, orders and warehouse on
-    ' their screens; the warehouses are read at login, so the user logs in again): two days listed with the staff's names, a day's shift changed
-    ' as the shift list's pick does, and saved.
+    ' their screens; the warehouses are read at login, so the user logs in again): two days listed with the staff's names, a day's shift picked
+    ' from the list of its cell (clicked open, the row picked, Enter), which fills in the shift's name, start and end, and saved.
     <Fact>
     Public Sub ShiftSheetNamesTheWarehousesStaffAndSavesAChangedShift()
         OrderBases(9956)
@@ -44,14 +44,21 @@ Public Class PersonelJobs3Tests
                                                              Dim GV = CType(Members.Field(F, "_GV"), DevExpress.XtraGrid.Views.Grid.GridView)
                                                              Dim Rows = Enumerable.Range(0, GV.RowCount).Where(Function(R) GV.GetRowCellDisplayText(R, "InvCode") = "94").ToArray
                                                              Shown = Rows.Select(Function(R) GV.GetRowCellDisplayText(R, "PCode") & " " & GV.GetRowCellDisplayText(R, "Family") & " " & GV.GetRowCellDisplayText(R, "ActionDateStr")).ToArray
-                                                             GV.FocusedRowHandle = Rows.Last
-                                                             GV.SetFocusedRowCellValue("ShiftTemp", 9957)
-                                                             GV.SetFocusedRowCellValue("ShiftDesc", "عصر")
+                                                             Dim T = CType(Members.Field(F, "_Grid"), Control).Controls.OfType(Of DataGridView).First
+                                                             Dim K = T.Columns.Cast(Of DataGridViewColumn).Single(Function(C) C.HeaderText = "شیفت").Index
+                                                             InvSaleJobs6Tests.Clicked(T, Rows.Last, K)
+                                                             InvSaleJobs6Tests.Clicked(T, Rows.Last, K)
+                                                             Dim Ed As Control = GV.ActiveEditor
+                                                             Dim List = CType(Ed.Controls(0), ComboBox)
+                                                             List.SelectedIndex = 1
+                                                             Members.Invoke(List, "OnSelectionChangeCommitted", EventArgs.Empty)
+                                                             Members.Invoke(Ed, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                                             Shown = Shown.Append(String.Join(" ", {"ShiftTemp", "ShiftDesc", "MinVal", "MaxVal"}.Select(Function(C) GV.GetRowCellDisplayText(Rows.Last, C)))).ToArray
                                                              Click(F, "CmdSave")
                                                          End Sub)
-        Assert.Equal({"9956 رضا نوري 1405/02/01", "9956 رضا نوري 1405/02/02", "9957 سارا كريمي 1405/02/01", "9957 سارا كريمي 1405/02/02"}, Shown)
+        Assert.Equal({"9956 رضا نوري 1405/02/01", "9956 رضا نوري 1405/02/02", "9957 سارا كريمي 1405/02/01", "9957 سارا كريمي 1405/02/02", "9957 عصر 15 23"}, Shown)
         Assert.Contains(".ثبت انجام شد", Texts)
-        Assert.Equal({"9956 1405/02/01 9956 صبح", "9956 1405/02/02 9956 صبح", "9957 1405/02/01 9956 صبح", "9957 1405/02/02 9957 عصر"},
-                     Lines("Select PCode, ActionDateStr, ShiftTemp, ShiftDesc From P_ActionShifts Where InvCode = 94 Order By PCode, ActionDate"))
+        Assert.Equal({"9956 1405/02/01 9956 صبح 7 15", "9956 1405/02/02 9956 صبح 7 15", "9957 1405/02/01 9956 صبح 7 15", "9957 1405/02/02 9957 عصر 15 23"},
+                     Lines("Select PCode, ActionDateStr, ShiftTemp, ShiftDesc, MinVal, MaxVal From P_ActionShifts Where InvCode = 94 Order By PCode, ActionDate"))
     End Sub
 End Class

@@ -421,7 +421,7 @@ namespace DevExpress.XtraEditors
         {
             var d = drop; drop = null;
             var a = new CloseUpEventArgs(PopupValue(c), accept);
-            CloseUp?.Invoke(this, a); Properties.RaiseCloseUp(this, a);
+            RaiseCloseUp(a);
             if (a.AcceptValue) EditValue = a.Value;
             var ce = new ClosedEventArgs(accept ? PopupCloseMode.Normal : PopupCloseMode.Cancel);
             Closed?.Invoke(this, ce); Properties.RaiseClosed(this, ce);
@@ -429,6 +429,7 @@ namespace DevExpress.XtraEditors
             d?.Dispose();
         }
         public virtual void ClosePopup() => drop?.Close(ToolStripDropDownCloseReason.CloseCalled);
+        protected void RaiseCloseUp(CloseUpEventArgs a) { CloseUp?.Invoke(this, a); Properties.RaiseCloseUp(this, a); }
     }
 
     // Editors whose hosted control is a ComboBox (item list or data source rows).
@@ -494,7 +495,19 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateProperties() => new RepositoryItemLookUpEditBase();
         public new RepositoryItemLookUpEditBase Properties => (RepositoryItemLookUpEditBase)base.Properties;
         protected override IList ItemSource => rows;
-        protected override object ValueOf(object row) => RepositoryItemLookUpEditBase.Field(row, Properties.ValueMember);
+        // A row picked from the list closes it up (CloseUp) with its value, or the row itself where no ValueMember is set; the editor then takes
+        // the value under the ValueMember in force after the handlers (a handler may set it on the grid's settings this in-place copy came from).
+        public LookUpEditBase()
+        {
+            Combo.SelectionChangeCommitted += (s, e) =>
+            {
+                var r = GetSelectedDataRow(); if (r == null) return;
+                var a = new CloseUpEventArgs(ValueOf(r), true); RaiseCloseUp(a);
+                var vm = ((RepositoryItemLookUpEditBase)(Properties.Origin ?? Properties)).ValueMember;
+                if (a.AcceptValue) EditValue = a.Value == r && vm != "" ? RepositoryItemLookUpEditBase.Field(r, vm) : a.Value;
+            };
+        }
+        protected override object ValueOf(object row) => Properties.ValueMember == "" ? row : RepositoryItemLookUpEditBase.Field(row, Properties.ValueMember);
         protected override ComboBoxStyle ComboStyle => ComboBoxStyle.DropDownList;
         protected override void FillItems()
         {

@@ -72,7 +72,8 @@ namespace DevExpress.XtraEditors.Repository
         internal BaseEdit CreateBoundEditor() { var e = CreateEditor(); e.UseProperties(this); return e; }
         // An editor that works with these settings, for the grid (stubs/DevExpressGrid) to edit a cell with: as in DevExpress, the editor gets its own copy
         // of the settings (with their event handlers), so what a ShownEditor handler sets on it (a filtered DataSource) stays with that editor.
-        public BaseEdit CreateInplaceEditor() { var e = CreateEditor(); e.UseProperties((RepositoryItem)MemberwiseClone()); return e; }
+        public BaseEdit CreateInplaceEditor() { var e = CreateEditor(); var p = (RepositoryItem)MemberwiseClone(); p.Origin = this; e.UseProperties(p); return e; }
+        internal RepositoryItem Origin; // the settings an in-place editor's copy was made from
     }
 
     public class RepositoryItemCollection : List<RepositoryItem>
