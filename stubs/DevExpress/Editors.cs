@@ -514,7 +514,8 @@ namespace DevExpress.XtraEditors
             rows = Properties.Rows();
             Combo.Items.Clear();
             var dm = string.IsNullOrEmpty(Properties.DisplayMember) ? Properties.ValueMember : Properties.DisplayMember;
-            foreach (var r in rows) Combo.Items.Add(Convert.ToString(RepositoryItemLookUpEditBase.Field(r, dm)));
+            // With neither member set, a row reads as all its fields, as the popup view's columns show it.
+            foreach (var r in rows) Combo.Items.Add(string.IsNullOrEmpty(dm) && r is System.Data.DataRowView v ? string.Join(" ", v.Row.ItemArray) : Convert.ToString(RepositoryItemLookUpEditBase.Field(r, dm)));
         }
         protected override void ShowValue() { int i = IndexOfValue(EditValue); if (Combo.SelectedIndex != i) Combo.SelectedIndex = i; }
         public object GetSelectedDataRow() => Combo.SelectedIndex >= 0 && Combo.SelectedIndex < rows.Count ? rows[Combo.SelectedIndex] : null;
