@@ -250,7 +250,7 @@ CREATE TABLE Good (
     GID int NULL,
     CountUnit nvarchar(30) NULL,
     SecondUnit nvarchar(30) NULL,
-    UnitsRatio float NULL,
+    UnitsRatio float NULL DEFAULT 1,
     LatinCountUnit nvarchar(30) NULL,
     LatinCountUnit2 nvarchar(30) NULL,
     BatchFlag bit NOT NULL DEFAULT 0,

@@ -1127,3 +1127,8 @@ RETURNS TABLE
 AS
 RETURN (SELECT * FROM dbo.i_stock_batch(@FinancYear, @BaseDate, '%', @InvCode, 1, 0))
 GO
+-- The visitors' detail group that 011's visitor lookups name by its id (UCSelector, FrmShowDataSelector: groupId = 153); a visitor's account takes it on 013's detail account screen by its code.
+SET IDENTITY_INSERT A_detailGroup ON
+INSERT INTO A_detailGroup (groupId, groupCode, groupName) VALUES (153, 153, N'ويزيتورها')
+SET IDENTITY_INSERT A_detailGroup OFF
+GO

@@ -3,7 +3,7 @@ Imports Xunit
 
 ' 014_Config ("پيكربندي"): systems and their operations, notices, constants, payroll setup, code changes, type groups, backup, partition, access lists.
 Public Class ConfigJobsTests
-    Private Shared Function Grid(ByVal F As Control, ByVal Name As String) As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
+    Friend Shared Function Grid(ByVal F As Control, ByVal Name As String) As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
         Return AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, Name)
     End Function
 

@@ -9,7 +9,7 @@ Public Class GoodInOutTests
     End Sub
 
     ' Types a cell as a user does: starts its editor, writes, ends the edit.
-    Private Shared Sub Typed(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+    Friend Shared Sub Typed(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
         G.vsfGoodList.Select(Row, Col)
         If G.vsfGoodList.Editor Is Nothing Then Assert.True(G.vsfGoodList.StartEditing(Row, Col))
         G.vsfGoodList.EditText = Value

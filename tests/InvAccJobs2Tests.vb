@@ -5,19 +5,19 @@ Imports Xunit
 ' 013_InvAcc trees, stock reports, dashboards and report types as frmMain's ribbon opens them (issue 13, second round).
 Public Class InvAccJobs2Tests
     ' Clicks a tree node with a mouse button, where the user clicks it.
-    Private Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode, ByVal B As MouseButtons)
+    Friend Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode, ByVal B As MouseButtons)
         Dim R = N.Bounds
         Members.Invoke(T, "OnMouseDown", New MouseEventArgs(B, 1, R.X + R.Width \ 2, R.Y + R.Height \ 2, 0))
     End Sub
 
     ' Presses a button as a click does: focus moves to it first (the box left is validated), then it is clicked.
-    Private Shared Sub Pressed(ByVal B As Button)
+    Friend Shared Sub Pressed(ByVal B As Button)
         B.Focus()
         B.PerformClick()
     End Sub
 
     ' Runs Act on the dialog once it is up and activated (Xvfb without a window manager activates none, so its activation is raised here); a failure closes it.
-    Private Shared Sub WhenActive(ByVal F As Form, ByVal Act As Action, ByVal Failed As Action(Of Exception))
+    Friend Shared Sub WhenActive(ByVal F As Form, ByVal Act As Action, ByVal Failed As Action(Of Exception))
         F.BeginInvoke(Sub()
                           Try
                               Members.Invoke(F, "OnActivated", EventArgs.Empty)

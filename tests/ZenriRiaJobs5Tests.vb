@@ -1,0 +1,182 @@
+Imports JMPUB
+Imports InvAcc
+Imports Xunit
+Imports ZenriRia
+Imports ZenriRia.DistributionSystem.Sales
+Imports J = Tests.ZenriRiaJobsTests
+
+' 011 on a fresh database with its rows entered on the screens (issue 38): the visitor, the quantity of a good without a second unit, the order to its return, 005's sales-manager window.
+Public Class ZenriRiaJobs5Tests
+    ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit; their three prices (selling 1000, 2000) on 008's
+    ' circular, applied; 10 of each received at warehouse 1; customers' class 94 allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the
+    ' visitors' group (code 153) on the detail account screen; the cash type group (014). Entered once.
+    Private Shared Sub Entered()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From TypeGroupsAccess Where TypeNo = 1805")) > 0 Then Return
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, "11")
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, "محصولات پخش")
+            Assert.True(G.StartEditing(G.Rows - 1, 9))
+            G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.EndsWith("كالا و محصول"))
+            Assert.True(G.FinishEditing())
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
+        For Each Gd In {({"Z9401", "كالاي پخش يك"}), ({"Z9402", "كالاي پخش دو"})}
+            MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+                Dim G = CType(F, frmGood)
+                G.cmbCatCode.SelectedValue = 11
+                Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+                Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+                G.GoodCode.Text = Gd(0)
+                Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                If Gd(0) = "Z9401" Then
+                    Dim Failed As Exception = Nothing
+                    Dialogs.Answering(Of Form)(Sub() Members.Invoke(G.GrpCode, "OnKeyDown", New KeyEventArgs(Keys.F2)),
+                        Sub(D)
+                            If TypeOf D Is frmGoodGrpEdit Then
+                                Dim E = CType(D, frmGoodGrpEdit)
+                                InvAccJobs2Tests.WhenActive(E, Sub()
+                                                                   E.GCode.Text = "9431" : E.GName.Text = "گروه پخش" : E.Capacity.Text = "9431"
+                                                                   InvAccJobs2Tests.Pressed(E.cmdOk)
+                                                               End Sub, Sub(Ex) Failed = Ex)
+                                Return
+                            End If
+                            Dim T = CType(D, frmGrpGoodTree)
+                            T.BeginInvoke(Sub()
+                                              Try
+                                                  Dim Root = T.TreeView1.Nodes(0)
+                                                  InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Left)
+                                                  InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Right)
+                                                  T.pop_new.PerformClick()
+                                                  Root.Expand()
+                                                  InvAccJobs2Tests.Clicked(T.TreeView1, Root.Nodes(0), MouseButtons.Left)
+                                                  T.Command1.PerformClick()
+                                              Catch Ex As Exception
+                                                  If Failed Is Nothing Then Failed = Ex
+                                                  T.Close()
+                                              End Try
+                                          End Sub)
+                        End Sub)
+                    If Failed IsNot Nothing Then Throw Failed
+                Else
+                    G.GrpCode.Text = "9431"
+                    Members.Invoke(G.GrpCode, "OnValidating", New ComponentModel.CancelEventArgs)
+                End If
+                G._dcmCountunit_1.Text = "عدد"
+                G.GoodName.Text = Gd(1)
+                Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+            End Sub)
+        Next
+        AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
+            Dim C = CType(F, Buy.frmCircularPriceTemp)
+            C.ToolStripNew.PerformClick()
+            For Each R In {1, 2}
+                C.FlexGood.Row = Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Single(Function(X) CStr(C.FlexGood(X, 0)) = "Z940" & R)
+                Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                C.FlexDetail.FinishEditing()
+                For Each Col In {5, 6, 7}
+                    BuyConfigJobsTests.Typed(C.FlexDetail, R, Col, CStr(R * (Col - 1) * 200))
+                Next
+            Next
+            Assert.Equal({".ثبت موقت انجام گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            Assert.Equal({".بخشنامه قیمت اعمال گرديد"}, AssetJobsTests.Shown(Sub() C.TlbApply.PerformClick()))
+        End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
+            Assert.Empty(GoodInOutTests.Shown(Sub()
+                                                  For Each R In {1, 2}
+                                                      GoodInOutTests.Typed(G, R, 5, "Z940" & R)
+                                                      GoodInOutTests.Typed(G, R, 13, "10")
+                                                  Next
+                                                  G.cmdSave.PerformClick()
+                                              End Sub))
+        End Sub)
+        FreshDbJobsTests.NewClass(95, "تامين كنندگان پخش", 11, 9431, "تامين كننده پخش")
+        FreshDbJobsTests.NewClass(94, "مشتريان پخش", 2)
+        FreshDbJobsTests.Allow(94)
+        FreshDbJobsTests.NewCustomer(9401, "مشتري پخش", 94)
+        FreshDbJobsTests.NewCustomer(9403, "مشتري دوم", 94)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
+            Dim L = CType(F, frmDetailClassIdent)
+            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", 3)
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
+                Sub(D)
+                    If TypeOf D Is frmDetailAccIdent Then
+                        Dim A = CType(D, frmDetailAccIdent)
+                        A.BeginInvoke(Sub()
+                                          A.cmdIns.PerformClick()
+                                          A.cmdExit.PerformClick()
+                                      End Sub)
+                    ElseIf TypeOf D Is frmDetailAcc Then
+                        Dim E = CType(D, frmDetailAcc)
+                        E.DetailAccCode.Text = "9402"
+                        E.DetailAccDesc.Text = "ويزيتور پخش"
+                        E.groupCode.Text = "153"
+                        Members.Invoke(E.groupCode, "OnValidating", New ComponentModel.CancelEventArgs)
+                        E.cmdOk.PerformClick()
+                    End If
+                End Sub))
+        End Sub)
+        AssetJobsTests.Screen("پيكربندي", "تعريف گروه", Sub(F)
+            AssetJobsTests.Click(F, "_cmdAction_3")
+            Dim G = ConfigJobsTests.Grid(F, "flxAssetPlace")
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, "نقدي")
+            Assert.Equal({"تغييرات ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "_cmdAction_1")))
+        End Sub)
+        ' No screen gives a type group the order's (1805) and the return's (1810) types on a fresh database (014's access screen lists BaseType, empty there).
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1), (2, 1810, 1)"))
+    End Sub
+
+    ' A new order in مديريت فروش with centre 1, visitor 9402 and customer Customer picked with their buttons, handed to Act.
+    Private Shared Sub NewOrder(ByVal M As FrmSalesManager, ByVal Customer As String, ByVal Act As Action(Of FrmOrderEntry))
+        Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),
+            Sub(E)
+                For Each U In {({"ucDS", "1"}), ({"ucCustomer", Customer}), ({"ucVisitor", "9402"})}
+                    J.Pick(CType(Members.Field(CType(Members.Field(E, U(0)), UCSelector), "btnSelect"), Button), U(1))
+                Next
+                Act(E)
+                E.Close()
+            End Sub)
+    End Sub
+
+    ' Good Code double-clicked in the order's goods list and Qty typed into the quantity dialog; the messages the dialog gave.
+    Private Shared Function Ordered(ByVal E As FrmOrderEntry, ByVal Code As String, ByVal Qty As String) As List(Of String)
+        Dim P = CType(Members.Field(E, "gridProd"), Janus.Windows.GridEX.GridEX), Said As List(Of String) = Nothing
+        P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) CStr(P.GetRow(I).Cells("GoodCode").Value) = Code)
+        Dialogs.Answering(Of FrmOrderProdEntry)(Sub() Members.Invoke(P, "OnDoubleClick", EventArgs.Empty),
+            Sub(D)
+                CType(Members.Field(D, "txtQty1"), TextBox).Text = Qty
+                Said = Dialogs.Answering(Sub() Members.Field(D, "btnOk").PerformClick())
+                If D.Visible Then D.Close()
+            End Sub)
+        Return Said
+    End Function
+
+    ' The lines of the order's basket: good, quantity, fee.
+    Private Shared Function Basket(ByVal E As FrmOrderEntry) As String()
+        Return CType(Members.Field(E, "dtprod"), DataTable).Rows.Cast(Of DataRow).Select(Function(R) String.Format("{0} {1} {2}", R("GoodCode"), CDbl(R("ProdQty")), CDbl(R("ProdPrice")))).ToArray
+    End Function
+
+    ' The visitors' lookup of a new order lists visitor 9402, whose account was put in the visitors' group on the detail account screen; he is picked.
+    <Fact>
+    Public Sub VisitorOfTheVisitorsGroupIsPickedOnTheOrder()
+        Entered()
+        Assert.Equal({"153"}, J.Rows("Select GroupId From A_DetailAccIdent Where DetailAccCode = 9402"))
+        J.Screen(Of FrmSalesManager)("مديريت فروش", Sub(M) NewOrder(M, "9401", Sub(E) Assert.Equal("9402", CType(Members.Field(E, "ucVisitor"), UCSelector).ID.Trim)))
+    End Sub
+
+    ' Z9401 (no second unit, 10 in stock) double-clicked on a new order: 11 typed into the quantity dialog is refused for the stock, 3 is taken into the basket at 1000.
+    <Fact>
+    Public Sub QuantityOfAGoodWithoutASecondUnitIsTaken()
+        Entered()
+        J.Screen(Of FrmSalesManager)("مديريت فروش", Sub(M) NewOrder(M, "9403",
+            Sub(E)
+                Assert.Equal({"موجودی کافی نمی باشد"}, Ordered(E, "Z9401", "11"))
+                Assert.Empty(Ordered(E, "Z9401", "3"))
+                Assert.Equal({"Z9401 3 1000"}, Basket(E))
+            End Sub))
+    End Sub
+End Class
