@@ -217,7 +217,7 @@ CREATE TABLE Fact_ref (
 )
 GO
 -- Issues the sale invoice (TypeNo 12) of approved request @idGRDB (frmFactAuto, one call per row): header from the request, one row per request row
--- priced at the customer's detail-group fee (G_DetailGroupGoodFee, latest on or before @CurDate) or the good's sale fee, plus @Margin percent.
+-- priced at the customer's detail-group fee (G_DetailGroupGoodFee, latest on or before @CurDate), else the request row's fee, else the good's sale fee, plus @Margin percent.
 -- @FNo 0 takes the next number of the year. A request already issued raises an error (the caller shows it on the row).
 CREATE PROCEDURE dbo.I_spDRFactInsert @idGRDB int, @SysCode smallint, @UserCode int, @InDelayFact nvarchar(50), @CurDate int, @Margin float, @Award bit, @FNo int, @RNo int, @JNo int
 AS
@@ -242,7 +242,7 @@ BEGIN
            ISNULL((SELECT F.Fee FROM G_DetailGroupGoodFee F JOIN A_DetailAccIdent D ON D.GroupId = F.groupId
                    WHERE D.DetailAccCode = H.DetailCode1 AND F.GoodCode = B.GoodCode
                      AND F.ExecutivDate = (SELECT MAX(X.ExecutivDate) FROM G_DetailGroupGoodFee X WHERE X.groupId = F.groupId AND X.GoodCode = F.GoodCode AND X.ExecutivDate <= @CurDate)),
-                  ISNULL(G.SaleFee, 0)) * (1 + ISNULL(@Margin, 0) / 100.0),
+                  ISNULL(B.Fee, ISNULL(G.SaleFee, 0))) * (1 + ISNULL(@Margin, 0) / 100.0),
            NULL, NULL, B.RowDesc
     FROM GoodRDBase B
     JOIN GRDBHeader H ON H.TypeNo = B.TypeNo AND H.FinancYear = B.FinancYear AND H.RDBaseNo = B.RDBaseNo

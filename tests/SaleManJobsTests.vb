@@ -10,7 +10,7 @@ Public Class SaleManJobsTests
     End Function
 
     ' The report that the window's button of this caption opens, over the working day (or the range From..To): "نمایش" clicked without a message; its rows as the named cells.
-    Private Shared Function Report(ByVal S As Form, ByVal Button As String, ByVal Cols() As String, Optional ByVal From As String = Nothing, Optional ByVal [To] As String = Nothing) As String()
+    Friend Shared Function Report(ByVal S As Form, ByVal Button As String, ByVal Cols() As String, Optional ByVal From As String = Nothing, Optional ByVal [To] As String = Nothing) As String()
         Dim Ribbon = CType(Members.Field(S, "_C1Ribbon1"), C1.Win.C1Ribbon.C1Ribbon)
         CType(Item(Ribbon.Tabs.SelectMany(Function(T) T.Groups).SelectMany(Function(G) G.Items.Cast(Of C1.Win.C1Ribbon.RibbonItem)), Button), C1.Win.C1Ribbon.RibbonButton).PerformClick()
         Dim R = S.MdiChildren.Last

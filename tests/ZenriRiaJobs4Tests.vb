@@ -7,7 +7,7 @@ Imports J = Tests.ZenriRiaJobsTests
 ' 011's "پخش" screens by hand: the order entry's boxes, the customer request's save button, the ticks of multi-pick lookups.
 Public Class ZenriRiaJobs4Tests
     ' A left click where the user sees cell (Col, Row) of grid G.
-    Private Shared Sub ClickCell(ByVal G As DataGridView, ByVal Row As Integer, ByVal Col As Integer)
+    Friend Shared Sub ClickCell(ByVal G As DataGridView, ByVal Row As Integer, ByVal Col As Integer)
         Dim R = G.GetCellDisplayRectangle(Col, Row, False)
         Dim A As New MouseEventArgs(MouseButtons.Left, 1, R.X + R.Width \ 2, R.Y + R.Height \ 2, 0)
         Members.Invoke(G, "OnMouseDown", A)

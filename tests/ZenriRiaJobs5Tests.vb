@@ -120,6 +120,17 @@ Public Class ZenriRiaJobs5Tests
                     End If
                 End Sub))
         End Sub)
+        AssetJobsTests.Screen("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+            AssetJobsTests.Box(Of RadioButton)(F, "_optRDType_1").Checked = True
+            Dim Code = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvType"), Cls = AssetJobsTests.Box(Of TextBox)(F, "txtRDClassCode")
+            Code.Text = "1803"
+            Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+            AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = "حواله فروش پخش"
+            Dim Box = AssetJobsTests.Box(Of ComboBox)(F, "cmbRDClassCode")
+            Box.SelectedIndex = Enumerable.Range(0, Box.Items.Count).Single(Function(I) CInt(CType(Box.Items(I), DataRowView)("typecode")) = 2)
+            Assert.Equal("2", Cls.Text)
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSaveRD")))
+        End Sub)
         AssetJobsTests.Screen("پيكربندي", "تعريف گروه", Sub(F)
             AssetJobsTests.Click(F, "_cmdAction_3")
             Dim G = ConfigJobsTests.Grid(F, "flxAssetPlace")
@@ -178,5 +189,98 @@ Public Class ZenriRiaJobs5Tests
                 Assert.Empty(Ordered(E, "Z9401", "3"))
                 Assert.Equal({"Z9401 3 1000"}, Basket(E))
             End Sub))
+    End Sub
+
+    ' 9401's order of 3 x Z9401 and 2 x Z9402 typed into the quantity dialog with visitor 9402, saved; approved, listed among the approved orders with credit
+    ' control, its tick clicked and invoiced. Once; returns the invoice's number.
+    Private Shared Function Sold() As Integer
+        Entered()
+        If J.Rows("Select 1 From Fact Where TypeNo = 12 And DetailCode1 = 9401").Length = 0 Then
+            J.Screen(Of FrmSalesManager)("مديريت فروش",
+                Sub(M)
+                    NewOrder(M, "9401", Sub(E)
+                                            Assert.Empty(Ordered(E, "Z9401", "3"))
+                                            Assert.Empty(Ordered(E, "Z9402", "2"))
+                                            Assert.Equal({"Z9401 3 1000", "Z9402 2 2000"}, Basket(E))
+                                            Assert.Equal({"آیا برای ثبت مطمئن هستید؟"}, Dialogs.Answering(Sub() J.Click(E, "btnOk")))
+                                        End Sub)
+                    Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                    Assert.Empty(Dialogs.Answering(Sub() J.Click(M, "radMenuItem1")))
+                    G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                    Assert.Equal("اطلاعاتی جهت نمایش موجود نیست", Dialogs.Answering(Sub() J.Click(M, "radMenuItem7")).Last)
+                    Dim Ok = CType(Members.Field(M, "gridOkOrder"), Janus.Windows.GridEX.GridEX)
+                    Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(M, "radMenuRetMain"), ToolStripMenuItem).DropDownItems(0).PerformClick()))
+                    Dim R = Enumerable.Range(0, Ok.RowCount).Single(Function(I) Convert.ToString(Ok.GetRow(I).Cells("DetailCode1").Value) = "9401")
+                    Assert.Equal("^_^", Convert.ToString(Ok.GetRow(R).Cells("ErrorDesc").Value))
+                    ZenriRiaJobs4Tests.ClickCell(Ok, R, 1)
+                    Assert.Contains("فاکتور با موفقیت ثبت شد", Dialogs.Answering(Sub() J.Click(M, "radMenuItem13")))
+                End Sub)
+        End If
+        Return CInt(J.Rows("Select FactNo From Fact Where TypeNo = 12 And DetailCode1 = 9401")(0))
+    End Function
+
+    ' The order of 9401 to its invoice (Sold): a sale invoice of 7000 by visitor 9402 with its delivery (1803); "چاپ A4 / فاکتور فروش" previews its lines; on
+    ' مدیریت فاکتورهای برگشتی 4 x Z9401 is refused (3 sold) and 1 x Z9401 taken back (a return invoice of 1000 and its receipt), then the return deleted there.
+    <Fact>
+    Public Sub OrderIsInvoicedPrintedAndPartReturned()
+        Dim No = Sold()
+        Assert.Equal({"9402 Z9401 3 7000", "9402 Z9402 2 7000"}, J.Rows("Select f.DetailCode2, i.GoodCode, i.Amount, f.FactPrice From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 12 And f.DetailCode1 = 9401 Order By i.GoodCode"))
+        Assert.Equal({"1803 Z9401 3", "1803 Z9402 2"}, J.Rows("Select h.TypeNo, d.GoodCode, d.Amount From GoodRecDlvH h Join GoodRecDlv d On d.idRD = h.idRD Where h.RDType = 2 And h.DetailCode = 9401 Order By d.GoodCode"))
+        J.Screen(Of FrmSalesManager)("مديريت فروش",
+            Sub(M)
+                CType(Members.Field(M, "ucCustomerFact"), UCSelector).ID = "9401"
+                CType(Members.Field(M, "jalnetixCalendar3"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(M, "jalnetixCalendar4"), JALNETIXCalendar).TextDate = Pub1.curDate
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(M, "radMenuItem16")))
+                Dim G = CType(Members.Field(M, "gridFact"), Janus.Windows.GridEX.GridEX)
+                G.Row = 0
+                G.GetRow(0).IsChecked = True
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(M, "radMenuItem26")))
+                Dim V = Application.OpenForms.Cast(Of Form).Last
+                Dim Cells = V.Controls.OfType(Of DataGridView).Single.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells.Cast(Of DataGridViewCell).Select(Function(C) CStr(C.Value)).ToArray).ToList
+                V.Close()
+                Dim Head = Cells.First(Function(R) R.Contains("GoodCode"))
+                Assert.Equal({"Z9401 3", "Z9402 2", "Z9401 3", "Z9402 2"}, Cells.Where(Function(R) R(Array.IndexOf(Head, "GoodCode")) Like "Z940#").Select(Function(R) R(Array.IndexOf(Head, "GoodCode")) & " " & R(Array.IndexOf(Head, "Amount"))))
+            End Sub)
+        J.Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
+            Sub(H)
+                Dialogs.Answering(Of FrmFactReturnEntry)(Sub() J.Click(H, "radMenuItem2"),
+                    Sub(E)
+                        J.Pick(CType(Members.Field(CType(Members.Field(E, "ucDS"), UCSelector), "btnSelect"), Button), "1")
+                        J.Pick(CType(Members.Field(CType(Members.Field(E, "ucCustomer"), UCSelector), "btnSelect"), Button), "9401")
+                        Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
+                        Dim Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                        G.GetRow(Row).Cells("RetQty").Value = 4
+                        Assert.Equal({"تعداد برگشتی نباید از تعداد قابل برگشت بیشتر باشد"}, Dialogs.Answering(Sub() J.Click(E, "btnCheck")))
+                        G.GetRow(Row).Cells("RetQty").Value = 1
+                        Assert.Empty(Dialogs.Answering(Sub() J.Click(E, "btnCheck")))
+                        Dialogs.Answering(Of FrmConfirmFactReturn)(Sub() J.Click(E, "btnOk"), Sub(F) Dialogs.Answering(Sub() J.Click(F, "btnOk")))
+                    End Sub)
+                Dim L = CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({"9401 " & No & " 1000"}, Enumerable.Range(0, L.RowCount).Select(Function(I) String.Format("{0} {1} {2}", L.GetRow(I).Cells("DetailCode1").Value, L.GetRow(I).Cells("BaseFactNo").Value, L.GetRow(I).Cells("Total").Value)))
+                Assert.Equal({"Z9401 1 1000"}, J.Rows("Select i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 13 And f.DetailCode1 = 9401"))
+                Assert.Equal({"1810 Z9401 1"}, J.Rows("Select h.TypeNo, d.GoodCode, d.Amount From GoodRecDlvH h Join GoodRecDlv d On d.idRD = h.idRD Where h.FactType = 13 And h.DetailCode = 9401"))
+                L.Row = 0
+                Assert.Equal({"آیا برای حذف برگشتی مطمئن هستید؟"}, Dialogs.Answering(Sub() J.Click(H, "radMenuItem4")))
+            End Sub)
+        Assert.Empty(J.Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401"))
+    End Sub
+
+    ' 005's sales-manager window (انبار, "مدیریت فروش") over the working day: 9401's approved order of 7000, the goods sold on its invoice, no promotion given, the
+    ' day's receipt (101, 20 goods) and sale delivery (1803, 5 goods), the sales of supplier 9431 (the goods' group); a range before the day finds nothing in any of them.
+    <Fact>
+    Public Sub SalesManagerWindowReportsTheOrder()
+        Sold()
+        InvAccCostingTests.FromRibbon(Of Inv.frmSaleMan)("مدیریت فروش",
+            Sub(S)
+                Assert.Equal({"9401 7000"}, SaleManJobsTests.Report(S, "تایید درخواست", {"DetailCode1", "SumPrice"}))
+                Assert.Equal({"Z9401 3 3000", "Z9402 2 4000"}, SaleManJobsTests.Report(S, "گزارش تجمعی کالا", {"GoodCode", "Amount", "Price"}))
+                Assert.Empty(SaleManJobsTests.Report(S, "گزارش جوایز و تخیفات", {"PromotionID"}))
+                Assert.Equal({"1 101 1 20", "1 1803 1 5"}, SaleManJobsTests.Report(S, "گزارش اسناد انبار", {"InvCode", "TypeNo", "DocCount", "Amount"}))
+                Assert.Equal({"9431 7000 0"}, SaleManJobsTests.Report(S, "گزارش فروش تامين کنندگان در سطح فاکتور", {"SupplierID", "Price", "RetPrice"}))
+                For Each B In {"تایید درخواست", "گزارش تجمعی کالا", "گزارش جوایز و تخیفات", "گزارش اسناد انبار", "گزارش فروش تامين کنندگان در سطح فاکتور"}
+                    Assert.Empty(SaleManJobsTests.Report(S, B, New String() {}, "1405/01/01", "1405/01/02"))
+                Next
+            End Sub, "انبار")
     End Sub
 End Class
