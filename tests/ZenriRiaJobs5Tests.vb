@@ -7,9 +7,10 @@ Imports J = Tests.ZenriRiaJobsTests
 
 ' 011 on a fresh database with its rows entered on the screens (issue 38): the visitor, the quantity of a good without a second unit, the order to its return, 005's sales-manager window.
 Public Class ZenriRiaJobs5Tests
-    ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit; their three prices (selling 1000, 2000) on 008's
-    ' circular, applied; 10 of each received at warehouse 1; customers' class 94 allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the
-    ' visitors' group (code 153) on the detail account screen; the cash type group (014). Entered once.
+    ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit, in goods group 9431 of supplier 9431 (class 95,
+    ' made in the good's group tree); their three prices (selling 1000, 2000) on 008's circular, applied; 10 of each received at warehouse 1; customers' class 94
+    ' allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the visitors' group (code 153) on the detail account screen; the sale
+    ' delivery's type 1803 and the cash type group (014). Entered once.
     Private Shared Sub Entered()
         Ui.Run(AddressOf TestDb.LoggedIn)
         If CInt(TestDb.Scalar("Select Count(*) From TypeGroupsAccess Where TypeNo = 1805")) > 0 Then Return
