@@ -5,19 +5,19 @@ Imports Xunit
 ' 013_InvAcc trees, stock reports, dashboards and report types as frmMain's ribbon opens them (issue 13, second round).
 Public Class InvAccJobs2Tests
     ' Clicks a tree node with a mouse button, where the user clicks it.
-    Private Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode, ByVal B As MouseButtons)
+    Friend Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode, ByVal B As MouseButtons)
         Dim R = N.Bounds
         Members.Invoke(T, "OnMouseDown", New MouseEventArgs(B, 1, R.X + R.Width \ 2, R.Y + R.Height \ 2, 0))
     End Sub
 
     ' Presses a button as a click does: focus moves to it first (the box left is validated), then it is clicked.
-    Private Shared Sub Pressed(ByVal B As Button)
+    Friend Shared Sub Pressed(ByVal B As Button)
         B.Focus()
         B.PerformClick()
     End Sub
 
     ' Runs Act on the dialog once it is up and activated (Xvfb without a window manager activates none, so its activation is raised here); a failure closes it.
-    Private Shared Sub WhenActive(ByVal F As Form, ByVal Act As Action, ByVal Failed As Action(Of Exception))
+    Friend Shared Sub WhenActive(ByVal F As Form, ByVal Act As Action, ByVal Failed As Action(Of Exception))
         F.BeginInvoke(Sub()
                           Try
                               Members.Invoke(F, "OnActivated", EventArgs.Empty)
@@ -121,13 +121,13 @@ Public Class InvAccJobs2Tests
             Dim T = CType(F, frmdetailGroup), Root = T.TreeView1.Nodes(0)
             Dim Shown = Dialogs.Answering(Of frmdetailGroupItem)(Sub()
                                                                      Clicked(T.TreeView1, Root, MouseButtons.Left)
-                                                                     For Each Want In {({"پيمانكاران 931"}), ({"پيمانكاران 931", "نمايندگان 932"})}
+                                                                     For Each Want In {({"ويزيتورها 153", "پيمانكاران 931"}), ({"ويزيتورها 153", "پيمانكاران 931", "نمايندگان 932"})}
                                                                          Clicked(T.TreeView1, Root, MouseButtons.Right)
                                                                          T.contextpop_new.PerformClick()
                                                                          Assert.Equal(Want, Texts(Root))
                                                                      Next
                                                                      Root.Expand()
-                                                                     Clicked(T.TreeView1, Root.Nodes(1), MouseButtons.Right)
+                                                                     Clicked(T.TreeView1, Root.Nodes(2), MouseButtons.Right)
                                                                      T.contextpop_Modify.PerformClick()
                                                                  End Sub, Sub(E)
                                                                               Dim Act = Edits.Dequeue()
@@ -135,7 +135,7 @@ Public Class InvAccJobs2Tests
                                                                           End Sub)
             If Failed IsNot Nothing Then Throw Failed
             Assert.Equal({"شرح وارد نشده"}, Shown)
-            Assert.Equal({"پيمانكاران 931", "نمايندگان فروش 932"}, Texts(Root))
+            Assert.Equal({"ويزيتورها 153", "پيمانكاران 931", "نمايندگان فروش 932"}, Texts(Root))
             Assert.Equal(1, T.TreeView1.Nodes.Count)
         End Sub)
         Assert.Equal("پيمانكاران|نمايندگان فروش", String.Join("|", SQLLib.SelectX("Select groupName From A_detailGroup Where groupCode In (931, 932) And parentId Is Null Order By groupCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))
