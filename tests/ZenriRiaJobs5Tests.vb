@@ -132,14 +132,10 @@ Public Class ZenriRiaJobs5Tests
             Assert.Equal("2", Cls.Text)
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSaveRD")))
         End Sub)
-        AssetJobsTests.Screen("پيكربندي", "تعريف گروه", Sub(F)
-            AssetJobsTests.Click(F, "_cmdAction_3")
-            Dim G = ConfigJobsTests.Grid(F, "flxAssetPlace")
-            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, "نقدي")
-            Assert.Equal({"تغييرات ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "_cmdAction_1")))
-        End Sub)
-        ' No screen gives a type group the order's (1805) and the return's (1810) types on a fresh database (014's access screen lists BaseType, empty there).
-        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into TypeGroupsAccess (TypeMode, TypeNo, TGCode) Values (1, 1805, 1), (2, 1810, 1)"))
+        ZenriRiaJobs6Tests.TypeGroup(1, "نقدي")
+        ZenriRiaJobs6Tests.TypeGiven(1, 1805, 1)
+        ZenriRiaJobs6Tests.ReceiptType(1810, "برگشت از فروش")
+        ZenriRiaJobs6Tests.TypeGiven(2, 1810, 1)
     End Sub
 
     ' A new order in مديريت فروش with centre 1, visitor 9402 and customer Customer picked with their buttons, handed to Act.
