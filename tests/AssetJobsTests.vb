@@ -88,7 +88,7 @@ Public Class AssetJobsTests
     End Sub
 
     ' An asset as frmEquipmentInsert saves it (cost Cost, in use from 1405/01/01).
-    Private Shared Sub AssetSeeded(ByVal BH As String, ByVal Name As String, ByVal Cls As String, ByVal Method As String, ByVal Life As Integer, ByVal Rate As Integer, ByVal Cost As Double)
+    Friend Shared Sub AssetSeeded(ByVal BH As String, ByVal Name As String, ByVal Cls As String, ByVal Method As String, ByVal Life As Integer, ByVal Rate As Integer, ByVal Cost As Double)
         SQLLib.ExecuteX("Insert Into As_zcMain (bh, mc, zclb, sybm, syqk, ccrq, rzrq, sl, dj, zcyz, ljzj, zcjz, zjff, nx, jczl) Values (N'" & BH & "', N'" & Name & "', N'" & Cls & "', N'اداري', N'در حال استفاده', " &
                         DateConvert.DtoN("1405/01/01") & ", " & DateConvert.DtoN("1405/01/01") & ", 1, " & Cost & ", " & Cost & ", 0, " & Cost & ", N'" & Method & "', " & Life & ", " & Rate & ")")
     End Sub

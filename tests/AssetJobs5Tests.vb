@@ -1,0 +1,36 @@
+Imports Xunit
+
+' 002_Asset ("اموال"), further jobs (fifth file).
+Public Class AssetJobs5Tests
+    ' Depreciation over a range typed into the first group "بازه محاسبات" of its ribbon page, which is wider than the screen: each group of the page
+    ' is scrolled into sight; two straight-line assets in use from 1405/01/01 (over 5 years) are listed for 1405/01/01-1405/01/31 with their 31 days.
+    <Fact>
+    Public Sub DepreciationRangeIsTypedIntoTheRibbonsFirstGroup()
+        Dim Accounts As New AssetJobsTests
+        Ui.Run(Sub()
+                   AssetJobsTests.ClassSeeded("اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0)
+                   AssetJobsTests.AssetSeeded("301", "ميز", "اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0, 3650000)
+                   AssetJobsTests.AssetSeeded("302", "صندلي", "اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0, 1825000)
+               End Sub)
+        AssetJobsTests.Screen("اموال", "محاسبه استهلاک دارایی ثابت", Sub(F)
+            Dim Page = All(F).OfType(Of FlowLayoutPanel).First(Function(P) P.AutoScroll)
+            For Each G As Control In Page.Controls
+                Page.ScrollControlIntoView(G)
+                Assert.True(Page.ClientRectangle.Contains(G.Bounds), G.Text)
+            Next
+            Dim Range = Page.Controls.Cast(Of Control).Single(Function(G) G.Text = "بازه محاسبات")
+            Page.ScrollControlIntoView(Range)
+            Dim Dates = All(Range).OfType(Of DevExpress.XtraEditors.BaseEdit).ToList
+            Dates(0).Text = "1405/01/01"
+            Dates(1).Text = "1405/01/31"
+            AssetJobsTests.Press(F, "انتخاب کالاهای دارای شرایط محاسبه استهلاک")
+            AssetJobsTests.Press(F, "پیش محاسبه استهلاک")
+            Dim G1 = CType(Members.Field(F, "_dgvEquiment"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Assert.Equal({"301 31 62,000 3,588,000", "302 31 31,000 1,794,000"}, Enumerable.Range(0, G1.RowCount).Select(Function(I) String.Join(" ", {"bh", "day", "price", "newprice"}.Select(Function(C) G1.GetRowCellDisplayText(I, C)))).ToArray)
+        End Sub)
+    End Sub
+
+    Private Shared Function All(ByVal F As Control) As IEnumerable(Of Control)
+        Return F.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(All(C)))
+    End Function
+End Class
