@@ -9,7 +9,7 @@ Public Class InvSaleJobs6Tests
     End Function
 
     ' Clicks a cell of the grid's table as the mouse does: pressed (the events queued by the press run), then released.
-    Private Shared Sub Clicked(ByVal T As DataGridView, ByVal Row As Integer, ByVal Col As Integer)
+    Friend Shared Sub Clicked(ByVal T As DataGridView, ByVal Row As Integer, ByVal Col As Integer)
         Dim R = T.GetCellDisplayRectangle(Col, Row, False)
         Dim E As New MouseEventArgs(MouseButtons.Left, 1, R.X + R.Width \ 2, R.Y + 3, 0)
         Members.Invoke(T, "OnMouseDown", E)

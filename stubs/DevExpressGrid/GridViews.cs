@@ -238,7 +238,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             if (RowHeight > 0 || CalcRowHeight != null)
             {
-                var he = new RowHeightEventArgs(h, RowHeight > 0 ? RowHeight : r.Height); CalcRowHeight?.Invoke(this, he);
+                var he = new RowHeightEventArgs(h, RowHeight > 0 ? RowHeight : high); CalcRowHeight?.Invoke(this, he);
                 if (he.RowHeight > 0) r.Height = he.RowHeight;
             }
             if (RowStyle != null)

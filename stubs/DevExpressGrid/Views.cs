@@ -647,7 +647,7 @@ namespace DevExpress.XtraGrid.Views.Base
 
         // ---- display in the GridControl's DataGridView
         internal DataGridView Shown => GridControl != null && GridControl.MainView == this ? GridControl.Table : null;
-        string columnsSig; List<GridColumn> shownCols = new List<GridColumn>(); bool showing;
+        string columnsSig; List<GridColumn> shownCols = new List<GridColumn>(); bool showing; internal int high;
         internal virtual bool CellReadOnly(GridColumn c) => !OptionsBehavior.Editable || OptionsBehavior.ReadOnly || !c.OptionsColumn.AllowEdit || c.OptionsColumn.ReadOnly;
         internal void SyncGrid()
         {
@@ -683,7 +683,9 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (t.Columns.Count > 0 && rows.Count > 0)
                 {
                     var all = new DataGridViewRow[rows.Count];
-                    for (int h = 0; h < rows.Count; h++) { all[h] = new DataGridViewRow(); all[h].CreateCells(t); FillRow(all[h], h); }
+                    // a row is as high as its cells' fonts need (Mono draws no text taller than its cell)
+                    high = Math.Max(t.RowTemplate.Height, t.Columns.Cast<DataGridViewColumn>().Max(k => (k.DefaultCellStyle.Font ?? t.Font).Height + 9));
+                    for (int h = 0; h < rows.Count; h++) { all[h] = new DataGridViewRow { Height = high }; all[h].CreateCells(t); FillRow(all[h], h); }
                     t.Rows.AddRange(all);
                 }
                 if (focused >= 0 && focused < t.Rows.Count && t.Columns.Count > 0) { int ci = Math.Max(0, shownCols.IndexOf(FocusedColumn)); try { t.CurrentCell = t.Rows[focused].Cells[ci]; } catch (Exception) { } if (editing) t.BeginEdit(true); }
