@@ -310,7 +310,8 @@ class Translator
         }
         if (alias != null) pieces.Add(("AS " + Quote(alias), 3));
         if (inList) EndItem();
-        if (top && pieces.Any(p => p.s == "*" || p.s.EndsWith(".*"))) cur.Star = true;
+        // a star is a select item of its own (SELECT *, a, *); a product (sl * dj) keeps the list's CAST types
+        if (top && pieces.Where((p, k) => p.s == "*" && (k == 0 || pieces[k - 1].k == 3) || p.s.EndsWith(".*")).Any()) cur.Star = true;
         var s = Join(pieces);
         if (limit != null) s += " LIMIT " + limit;
         return s;
