@@ -3,7 +3,7 @@ Imports Xunit
 ' 002_Asset ("اموال"), further jobs (fifth file).
 Public Class AssetJobs5Tests
     ' Depreciation over a range typed into the first group "بازه محاسبات" of its ribbon page, which is wider than the screen: each group of the page
-    ' is scrolled into sight; two straight-line assets in use from 1405/01/01 (over 5 years) are ticked for the range 1405/01/01-1405/01/31 and listed with their 31 days.
+    ' is scrolled into sight; two straight-line assets in use from 1405/01/01 (over 5 years) are ticked for the range typed, 1405/01/11-1405/01/31, and listed with its 21 days.
     <Fact>
     Public Sub DepreciationRangeIsTypedIntoTheRibbonsFirstGroup()
         Dim Accounts As New AssetJobsTests
@@ -21,14 +21,20 @@ Public Class AssetJobs5Tests
             Dim Range = Page.Controls.Cast(Of Control).Single(Function(G) G.Text = "بازه محاسبات")
             Page.ScrollControlIntoView(Range)
             Dim Dates = All(Range).OfType(Of DevExpress.XtraEditors.BaseEdit).ToList
-            Dates(0).Text = "1405/01/01"
-            Dates(1).Text = "1405/01/31"
+            For Each D In {"0 1405/01/11", "1 1405/01/31"}
+                Dim Box = All(Dates(CInt(D.Split(" "c)(0)))).OfType(Of TextBox).First
+                Box.SelectAll()
+                For Each Ch In D.Split(" "c)(1)
+                    Dim M = Message.Create(Box.Handle, &H102, New IntPtr(AscW(Ch)), IntPtr.Zero)
+                    Members.Invoke(Box, "WndProc", M)
+                Next
+            Next
             AssetJobsTests.Press(F, "انتخاب کالاهای دارای شرایط محاسبه استهلاک")
             AssetJobsTests.Press(F, "پیش محاسبه استهلاک")
             Dim Shown = All(F).OfType(Of DataGridView).First(Function(T) T.Columns.Count > 0 AndAlso T.Columns(0).HeaderText = "انتخاب")
             Assert.Equal({True, True}, Shown.Rows.Cast(Of DataGridViewRow).Select(Function(R) CBool(R.Cells(0).FormattedValue)).ToArray)
             Dim G1 = CType(Members.Field(F, "_dgvEquiment"), DevExpress.XtraGrid.Views.Grid.GridView)
-            Assert.Equal({"301 31 62,000 3,588,000", "302 31 31,000 1,794,000"}, Enumerable.Range(0, G1.RowCount).Select(Function(I) String.Join(" ", {"bh", "day", "price", "newprice"}.Select(Function(C) G1.GetRowCellDisplayText(I, C)))).ToArray)
+            Assert.Equal({"301 21 42,000 3,608,000", "302 21 21,000 1,804,000"}, Enumerable.Range(0, G1.RowCount).Select(Function(I) String.Join(" ", {"bh", "day", "price", "newprice"}.Select(Function(C) G1.GetRowCellDisplayText(I, C)))).ToArray)
         End Sub)
     End Sub
 

@@ -345,7 +345,7 @@ namespace DevExpress.XtraEditors
             }
             else if (simple)
             {
-                while (pos < mask.Length && !Slot(pos)) { if (pos >= b.TextLength) b.AppendText(mask[pos].ToString()); pos++; b.SelectionStart = pos; }
+                while (pos < mask.Length && !Slot(pos)) { if (pos >= b.TextLength) b.AppendText(mask[pos].ToString()); else if (b.Text[pos] != mask[pos]) { b.Select(pos, 1); b.SelectedText = mask[pos].ToString(); } pos++; b.SelectionStart = pos; }
                 char k = pos < mask.Length ? mask[pos] : ' ';
                 bool ok = pos < mask.Length && ((k == '0' || k == '9' || k == '#') ? char.IsDigit(e.KeyChar) : (k == 'L' || k == '?') ? char.IsLetter(e.KeyChar) : true);
                 if (ok) b.Select(pos, pos < b.TextLength ? 1 : 0);
