@@ -127,6 +127,7 @@ End Sub
 Private Sub m_new_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles m_new.Click
 
         PerImage.Image = Nothing
+        Pcode.Text = ""
         DetailDesc.Text = " "
         Lname.Text = ""
         Fname.Text = ""
