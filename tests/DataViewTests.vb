@@ -93,7 +93,6 @@ Public Class DataViewTests
     <Fact>
     Public Sub InvoiceArchiveListsTheInvoiceWithItsDeliveryAndViewOpensTheInvoice()
         SeedReceiptAndDelivery()
-        SQLLib.ExecuteX("If Not Exists (Select * From FactType Where TypeNo = 12) Insert Into FactType (TypeNo, TypeDsc) Values (12, N'فاكتور فروش')")
         SQLLib.ExecuteX("If Not Exists (Select * From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9101) Begin " &
                         "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, InvCode, FactPrice, Description) Values (12, N'1405', 9101, 20100, N'1405/01/11', 1, 100, N'فاكتور آرشيو') " &
                         "Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, Price, RD_UID) Select 12, N'1405', 9101, 1, N'1001', 5, 100, RD_UID From GoodRecDlv Where RDType = 2 And FinancYear = N'1405' And RDNo = 9101 End")

@@ -13,14 +13,17 @@ Public Class InvSaleJobs2Tests
     Public Sub InvoiceCreditDaysShowWhatIsCollectedAndWhatRemains()
         Dim Due = "1405/02/08"
         FreshDbJobsTests.Classed(9181, "مشتريان پخش", 2)
+        FreshDbJobsTests.Allow(9181)
+        ' The list takes only groups under group id 118, which no screen enters (a group entered on 013's screens takes the next id, 154 on);
+        ' the customer is put in it on the detail account screen.
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
+                                     " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181" &
+                                     " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)"))
+        ZenriRiaJobs5Tests.Account(9181, 91801, "فروشگاه البرز", 9181)
+        ' The list takes only invoices issued from approved requests (base type 1801), a type no screen enters (BaseType holds 1805 alone on a
+        ' fresh database; the sales manager issues its invoices from 1805 requests): the request, its invoice and the receipt on it go in by SQL.
         Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
-                                   " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181" &
-                                   " Delete From I_UserTypeDetailClassAllow Where ClassCode = 9181" &
-                                   " Insert Into I_UserTypeDetailClassAllow (SysCode, UserTypeCode, ClassCode, AllowFlag) Select SysCode, 1, 9181, 1 From Z_Systems" &
-                                   " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass, GroupId) Select 91801, N'فروشگاه البرز', 9181, groupId From A_detailGroup Where groupCode = 9181" &
-                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
+                   SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
                                    " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801" &
                                    " Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, Price, lastStatus) Values (N'1405', 1, 91801, 1, " & DateConvert.DtoN("1405/01/20") & ", 400000, 1)" &
                                    " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo, Creditdays) Select idRP, N'1405', 91801, 1, 1, 1, 400000, 91801, 12, N'1405', 91801, 0 From RecPay Where ReceiveNo = 91801")

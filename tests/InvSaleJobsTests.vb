@@ -409,8 +409,7 @@ Public Class InvSaleJobsTests
     Public Sub LogicalStockDeductsOpenRequestsBeforeTheDay()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Insert Into BaseType (TypeNo, TypeDsc, LogicStock) Select 1805, N'درخواست مشتري', -1 Where Not Exists (Select 1 From BaseType Where TypeNo = 1805)" &
-                                   " Delete From GoodRDBase Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177 Delete From GRDBHeader Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177" &
+                   SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177 Delete From GRDBHeader Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177" &
                                    " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1805, N'1405', 9177, " & DateConvert.DtoN("1405/01/05") & ", N'1405/01/05', 9171, 1)" &
                                    " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1805, N'1405', 9177, 1, N'1002', 4)")
                End Sub)

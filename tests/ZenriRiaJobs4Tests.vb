@@ -20,13 +20,22 @@ Public Class ZenriRiaJobs4Tests
         Return F.GetChildAtPoint(F.PointToClient(C.PointToScreen(New Point(R.X + R.Width \ 2, R.Y + R.Height \ 2))))
     End Function
 
-    ' New order (مديريت فروش, new): a click on the centre, visitor and customer boxes and on the goods' first row reaches them; each picked with its
-    ' button, two goods in the basket, saved; approved, its tick clicked among the approved orders and invoiced: a sale invoice of 7000.
+    ' New order (مديريت فروش, new), visitor 9402 put in the visitors' group on the detail account screen and made 9401's on "تعریف مشتریان": a click on
+    ' the centre, visitor and customer boxes and on the goods' first row reaches them; each picked with its button, two goods in the basket, saved;
+    ' approved, its tick clicked among the approved orders and invoiced: a sale invoice of 7000.
     <Fact>
     Public Sub OrderIsEnteredOnItsBoxesApprovedAndInvoiced()
         J.Parties()
-        Ui.Run(Sub() SQLLib.ExecuteX("If Not Exists (Select 1 From A_DetailClass Where ClassCode = 93) Insert Into A_DetailClass (ClassCode, ClassDesc, ClassType) Values (93, N'ويزيتورها', 3)" &
-                                     " Update A_DetailAccIdent Set DetailClass = 93, GroupId = 153 Where DetailAccCode = 9402 Update CompanyPersonIdent Set ActArea = 9402 Where CompanyCode = 9401"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9402")) ' Parties' bare visitor, entered again of staff class 3
+        ZenriRiaJobs5Tests.Account(3, 9402, "ويزيتور پخش", 153)
+        J.Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
+            Sub(H)
+                Dialogs.Answering(Sub() J.Click(H, "radMenuItem1"))
+                Dim G = CType(Members.Field(H, "gridBatch"), Janus.Windows.GridEX.GridEX)
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailAccCode").Value) = "9401")
+                J.Click(H, "radMenuItem3")
+                J.EnterCustomer("", "", "ActArea", "9402")
+            End Sub)
         J.Screen(Of FrmSalesManager)("مديريت فروش",
             Sub(M)
                 Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),

@@ -100,27 +100,7 @@ Public Class ZenriRiaJobs5Tests
         FreshDbJobsTests.Allow(94)
         FreshDbJobsTests.NewCustomer(9401, "مشتري پخش", 94)
         FreshDbJobsTests.NewCustomer(9403, "مشتري دوم", 94)
-        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
-            Dim L = CType(F, frmDetailClassIdent)
-            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", 3)
-            Assert.Empty(Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
-                Sub(D)
-                    If TypeOf D Is frmDetailAccIdent Then
-                        Dim A = CType(D, frmDetailAccIdent)
-                        A.BeginInvoke(Sub()
-                                          A.cmdIns.PerformClick()
-                                          A.cmdExit.PerformClick()
-                                      End Sub)
-                    ElseIf TypeOf D Is frmDetailAcc Then
-                        Dim E = CType(D, frmDetailAcc)
-                        E.DetailAccCode.Text = "9402"
-                        E.DetailAccDesc.Text = "ويزيتور پخش"
-                        E.groupCode.Text = "153"
-                        Members.Invoke(E.groupCode, "OnValidating", New ComponentModel.CancelEventArgs)
-                        E.cmdOk.PerformClick()
-                    End If
-                End Sub))
-        End Sub)
+        Account(3, 9402, "ويزيتور پخش", 153)
         AssetJobsTests.Screen("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
             AssetJobsTests.Box(Of RadioButton)(F, "_optRDType_1").Checked = True
             Dim Code = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvType"), Cls = AssetJobsTests.Box(Of TextBox)(F, "txtRDClassCode")
@@ -136,6 +116,31 @@ Public Class ZenriRiaJobs5Tests
         ZenriRiaJobs6Tests.TypeGiven(1, 1805, 1)
         ZenriRiaJobs6Tests.ReceiptType(1810, "برگشت از فروش")
         ZenriRiaJobs6Tests.TypeGiven(2, 1810, 1)
+    End Sub
+
+    ' Detail account Code (Desc) of class Cls in the detail group of code Group, entered from the class's accounts list on "معرفي طبقات تفصیل".
+    Friend Shared Sub Account(ByVal Cls As Integer, ByVal Code As Integer, ByVal Desc As String, ByVal Group As Integer)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
+            Dim L = CType(F, frmDetailClassIdent)
+            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", Cls)
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
+                Sub(D)
+                    If TypeOf D Is frmDetailAccIdent Then
+                        Dim A = CType(D, frmDetailAccIdent)
+                        A.BeginInvoke(Sub()
+                                          A.cmdIns.PerformClick()
+                                          A.cmdExit.PerformClick()
+                                      End Sub)
+                    ElseIf TypeOf D Is frmDetailAcc Then
+                        Dim E = CType(D, frmDetailAcc)
+                        E.DetailAccCode.Text = CStr(Code)
+                        E.DetailAccDesc.Text = Desc
+                        E.groupCode.Text = CStr(Group)
+                        Members.Invoke(E.groupCode, "OnValidating", New ComponentModel.CancelEventArgs)
+                        E.cmdOk.PerformClick()
+                    End If
+                End Sub))
+        End Sub)
     End Sub
 
     ' A new order in مديريت فروش with centre 1, visitor 9402 and customer Customer picked with their buttons, handed to Act.
