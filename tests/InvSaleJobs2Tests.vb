@@ -21,13 +21,12 @@ Public Class InvSaleJobs2Tests
                                      " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)"))
         ZenriRiaJobs5Tests.Account(9181, 91801, "فروشگاه البرز", 9181)
         ' The list takes only invoices issued from approved requests (base type 1801), a type no screen enters (BaseType holds 1805 alone on a
-        ' fresh database; the sales manager issues its invoices from 1805 requests): the request, its invoice and the receipt on it go in by SQL.
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
-                                   " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801" &
-                                   " Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, Price, lastStatus) Values (N'1405', 1, 91801, 1, " & DateConvert.DtoN("1405/01/20") & ", 400000, 1)" &
-                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo, Creditdays) Select idRP, N'1405', 91801, 1, 1, 1, 400000, 91801, 12, N'1405', 91801, 0 From RecPay Where ReceiveNo = 91801")
-               End Sub)
+        ' fresh database; the sales manager issues its invoices from 1805 requests): the request and its invoice go in by SQL. So does the receipt
+        ' on the invoice: 007's cash receipt stops at a source on invoices ("Column 'TypeDsc' does not belong to table", R_vwRPTypeDsc has none).
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
+                                     " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801" &
+                                     " Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, Price, lastStatus) Values (N'1405', 1, 91801, 1, " & DateConvert.DtoN("1405/01/20") & ", 400000, 1)" &
+                                     " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo, Creditdays) Select idRP, N'1405', 91801, 1, 1, 1, 400000, 91801, 12, N'1405', 91801, 0 From RecPay Where ReceiveNo = 91801"))
         MainTests.FromRibbon("فروش", "وضعیت فاکتورها",
                              Sub(F)
                                  Dim Grp = C(F, "ChkComboInv")
