@@ -197,8 +197,9 @@ CREATE TABLE ChequeSerials (
 GO
 CREATE VIEW R_vwRPTypeDsc
 AS
-SELECT T.RPID, T.RPCode, T.RPDsc, T.AstCode AS AstAccCode, T.AstCode, A.AstAccDesc, A.AstAccDesc AS AstDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.grpCode AS RPGroup, T.grpCode, T.MaliatFlag, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo
+SELECT T.RPID, T.RPCode, T.RPDsc, T.AstCode AS AstAccCode, T.AstCode, A.AstAccDesc, A.AstAccDesc AS AstDesc, ISNULL(A.AccCondition, 1) AS AccCondition, T.grpCode AS RPGroup, T.grpCode, T.MaliatFlag, G.grpDesc AS RPGroupDsc, T.MaliatPercent, T.MaliatAstCode, T.BaseType, T.BaseTypeNo, T.BaseDetailNo, T.DetailNo, COALESCE(B.TypeDsc, F.TypeDsc) AS TypeDsc
 FROM RecPayType T LEFT JOIN A_AstAccIdent A ON A.AstAccCode = T.AstCode LEFT JOIN R_RpGroup G ON G.GrpCode = T.grpCode
+    LEFT JOIN BaseType B ON T.BaseType = 3 AND B.TypeNo = T.BaseTypeNo LEFT JOIN FactType F ON T.BaseType = 5 AND F.TypeNo = T.BaseTypeNo
 GO
 -- Rows of a voucher as frmRecPay_new's grid loads them (by column name).
 CREATE VIEW R_vwRecPayItemV
