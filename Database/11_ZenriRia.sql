@@ -1132,3 +1132,8 @@ SET IDENTITY_INSERT A_detailGroup ON
 INSERT INTO A_detailGroup (groupId, groupCode, groupName) VALUES (153, 153, N'ويزيتورها')
 SET IDENTITY_INSERT A_detailGroup OFF
 GO
+-- The customers' detail group that 006's invoice credit days screen (frmFactCreditDays) lists the groups under by its id (parentId = 118); a group under it is made on 013's detail groups tree.
+SET IDENTITY_INSERT A_detailGroup ON
+INSERT INTO A_detailGroup (groupId, groupCode, groupName) VALUES (118, 118, N'گروه مشتريان')
+SET IDENTITY_INSERT A_detailGroup OFF
+GO

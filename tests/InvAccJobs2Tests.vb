@@ -121,13 +121,13 @@ Public Class InvAccJobs2Tests
             Dim T = CType(F, frmdetailGroup), Root = T.TreeView1.Nodes(0)
             Dim Shown = Dialogs.Answering(Of frmdetailGroupItem)(Sub()
                                                                      Clicked(T.TreeView1, Root, MouseButtons.Left)
-                                                                     For Each Want In {({"ويزيتورها 153", "پيمانكاران 931"}), ({"ويزيتورها 153", "پيمانكاران 931", "نمايندگان 932"})}
+                                                                     For Each Want In {({"گروه مشتريان 118", "ويزيتورها 153", "پيمانكاران 931"}), ({"گروه مشتريان 118", "ويزيتورها 153", "پيمانكاران 931", "نمايندگان 932"})}
                                                                          Clicked(T.TreeView1, Root, MouseButtons.Right)
                                                                          T.contextpop_new.PerformClick()
                                                                          Assert.Equal(Want, Texts(Root))
                                                                      Next
                                                                      Root.Expand()
-                                                                     Clicked(T.TreeView1, Root.Nodes(2), MouseButtons.Right)
+                                                                     Clicked(T.TreeView1, Root.Nodes(3), MouseButtons.Right)
                                                                      T.contextpop_Modify.PerformClick()
                                                                  End Sub, Sub(E)
                                                                               Dim Act = Edits.Dequeue()
@@ -135,7 +135,7 @@ Public Class InvAccJobs2Tests
                                                                           End Sub)
             If Failed IsNot Nothing Then Throw Failed
             Assert.Equal({"شرح وارد نشده"}, Shown)
-            Assert.Equal({"ويزيتورها 153", "پيمانكاران 931", "نمايندگان فروش 932"}, Texts(Root))
+            Assert.Equal({"گروه مشتريان 118", "ويزيتورها 153", "پيمانكاران 931", "نمايندگان فروش 932"}, Texts(Root))
             Assert.Equal(1, T.TreeView1.Nodes.Count)
         End Sub)
         Assert.Equal("پيمانكاران|نمايندگان فروش", String.Join("|", SQLLib.SelectX("Select groupName From A_detailGroup Where groupCode In (931, 932) And parentId Is Null Order By groupCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))

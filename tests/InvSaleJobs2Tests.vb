@@ -14,11 +14,23 @@ Public Class InvSaleJobs2Tests
         Dim Due = "1405/02/08"
         FreshDbJobsTests.Classed(9181, "مشتريان پخش", 2)
         FreshDbJobsTests.Allow(9181)
-        ' The list takes only groups under group id 118, which no screen enters (a group entered on 013's screens takes the next id, 154 on);
-        ' the customer is put in it on the detail account screen.
+        ' The list takes only groups under group id 118: the group is made under it on 013's detail groups tree, the customer put in it on the detail account screen.
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
-                                     " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181" &
-                                     " Insert Into A_detailGroup (groupCode, groupName, parentId) Values (9181, N'مشتريان شمال', 118)"))
+                                     " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181"))
+        Dim Failed As Exception = Nothing
+        MainTests.FromRibbon("حسابداري انبار", "ساختار درختي طبقات تفصيل", Sub(F)
+            Dim T = CType(F, InvAcc.frmdetailGroup), Root = T.TreeView1.Nodes(0)
+            InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Left)
+            Root.Expand()
+            Assert.Empty(Dialogs.Answering(Of InvAcc.frmdetailGroupItem)(Sub()
+                                                                             InvAccJobs2Tests.Clicked(T.TreeView1, Root.Nodes("R118"), MouseButtons.Right)
+                                                                             T.contextpop_new.PerformClick()
+                                                                         End Sub, Sub(E) InvAccJobs2Tests.WhenActive(E, Sub()
+                                                                                                                             E.groupCode.Text = "9181" : E.groupName.Text = "مشتريان شمال"
+                                                                                                                             InvAccJobs2Tests.Pressed(E.cmdOk)
+                                                                                                                         End Sub, Sub(Ex) Failed = Ex)))
+        End Sub)
+        If Failed IsNot Nothing Then Throw Failed
         ZenriRiaJobs5Tests.Account(9181, 91801, "فروشگاه البرز", 9181)
         ' The list takes only invoices issued from approved requests (base type 1801), a type no screen enters (BaseType holds 1805 alone on a
         ' fresh database; the sales manager issues its invoices from 1805 requests): the request and its invoice go in by SQL. So does the receipt
