@@ -1127,13 +1127,11 @@ RETURNS TABLE
 AS
 RETURN (SELECT * FROM dbo.i_stock_batch(@FinancYear, @BaseDate, '%', @InvCode, 1, 0))
 GO
--- The visitors' detail group that 011's visitor lookups name by its id (UCSelector, FrmShowDataSelector: groupId = 153); a visitor's account takes it on 013's detail account screen by its code.
+-- The detail groups the code names by their ids: the visitors' group of 011's visitor lookups (UCSelector, FrmShowDataSelector: groupId = 153), which a visitor's account
+-- takes on 013's detail account screen by its code, and the customers' group that 006's invoice credit days screen (frmFactCreditDays: parentId = 118) lists the groups
+-- under, which are made under it on 013's detail groups tree.
 SET IDENTITY_INSERT A_detailGroup ON
 INSERT INTO A_detailGroup (groupId, groupCode, groupName) VALUES (153, 153, N'ويزيتورها')
-SET IDENTITY_INSERT A_detailGroup OFF
-GO
--- The customers' detail group that 006's invoice credit days screen (frmFactCreditDays) lists the groups under by its id (parentId = 118); a group under it is made on 013's detail groups tree.
-SET IDENTITY_INSERT A_detailGroup ON
 INSERT INTO A_detailGroup (groupId, groupCode, groupName) VALUES (118, 118, N'گروه مشتريان')
 SET IDENTITY_INSERT A_detailGroup OFF
 GO
