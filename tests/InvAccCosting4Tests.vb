@@ -173,7 +173,13 @@ Public Class InvAccCosting4Tests
                                                    Dim Seen As New HashSet(Of Form)
                                                    F.CmdDelAndSave.PerformClick()
                                                    Do While F.BackgroundWorker1.IsBusy
-                                                       For Each B As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                       ' The worker's thread adds its message box to the open forms while they may be read here: read again on the next turn.
+                                                       Dim Open As Form() = {}
+                                                       Try
+                                                           Open = Application.OpenForms.Cast(Of Form).ToArray()
+                                                       Catch Ex As Exception When TypeOf Ex Is InvalidOperationException OrElse TypeOf Ex Is IndexOutOfRangeException
+                                                       End Try
+                                                       For Each B As Form In Open
                                                            If B.GetType.Name.Contains("MessageBox") AndAlso B.IsHandleCreated AndAlso Seen.Add(B) Then B.BeginInvoke(New MethodInvoker(AddressOf B.Close))
                                                        Next
                                                        Application.DoEvents()
