@@ -26,8 +26,6 @@ Public Class ZenriRiaJobs4Tests
     <Fact>
     Public Sub OrderIsEnteredOnItsBoxesApprovedAndInvoiced()
         J.Parties()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9402")) ' Parties' bare visitor, entered again of staff class 3
-        ZenriRiaJobs5Tests.Account(3, 9402, "ويزيتور پخش", 153)
         J.Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
             Sub(H)
                 Dialogs.Answering(Sub() J.Click(H, "radMenuItem1"))

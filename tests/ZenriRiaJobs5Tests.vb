@@ -7,13 +7,10 @@ Imports J = Tests.ZenriRiaJobsTests
 
 ' 011 on a fresh database with its rows entered on the screens (issue 38): the visitor, the quantity of a good without a second unit, the order to its return, 005's sales-manager window.
 Public Class ZenriRiaJobs5Tests
-    ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit, in goods group 9431 of supplier 9431 (class 95,
-    ' made in the good's group tree); their three prices (selling 1000, 2000) on 008's circular, applied; 10 of each received at warehouse 1; customers' class 94
-    ' allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the visitors' group (code 153) on the detail account screen; the sale
-    ' delivery's type 1803 and the cash type group (014). Entered once.
-    Private Shared Sub Entered()
-        Ui.Run(AddressOf TestDb.LoggedIn)
-        If CInt(TestDb.Scalar("Select Count(*) From TypeGroupsAccess Where TypeNo = 1805")) > 0 Then Return
+    ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit, their batch box ticked (011's goods lookups
+    ' list only such), in goods group 9431 (made in the good's group tree). Entered unless Z9401 is there.
+    Friend Shared Sub Goods()
+        If J.Rows("Select 1 From Good Where GoodCode = N'Z9401'").Length > 0 Then Return
         MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
             Dim C = CType(F, frmCategory), G = C.VSCATEGORY
             Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
@@ -66,10 +63,20 @@ Public Class ZenriRiaJobs5Tests
                     Members.Invoke(G.GrpCode, "OnValidating", New ComponentModel.CancelEventArgs)
                 End If
                 G._dcmCountunit_1.Text = "عدد"
+                G.BatchFlg.Checked = True
                 G.GoodName.Text = Gd(1)
                 Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
             End Sub)
         Next
+    End Sub
+
+    ' The goods (Goods), their group 9431 of supplier 9431 (class 95); their three prices (selling 1000, 2000) on 008's circular, applied; 10 of each received at warehouse 1; customers' class 94
+    ' allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the visitors' group (code 153) on the detail account screen; the sale
+    ' delivery's type 1803 and the cash type group (014). Entered once.
+    Private Shared Sub Entered()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From TypeGroupsAccess Where TypeNo = 1805")) > 0 Then Return
+        Goods()
         AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
             Dim C = CType(F, Buy.frmCircularPriceTemp)
             C.ToolStripNew.PerformClick()

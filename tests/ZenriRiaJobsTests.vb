@@ -5,7 +5,7 @@ Imports ZenriRia.DistributionSystem.Sales
 
 ' 011's "پخش" screens beyond the sales manager's orders: invoice list, customers and credit, bans, promotions, reports, the A4 invoice.
 Public Class ZenriRiaJobsTests
-    ' Customer 9401 of class 94, which admin's user type may see (allowed on 014's screen; visitor 9402), goods Z9401/Z9402; none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups, entered there with the return receipt type 1810).
+    ' Customer 9401 of class 94, which admin's user type may see (allowed on 014's screen); visitor 9402 of the staff class 3 in the visitors' group (153), entered on the detail account screen; goods Z9401/Z9402 on the good screen (ZenriRiaJobs5Tests.Goods); none of their orders, invoices or deliveries left. Settlement type 1 offered to orders and returns (014's type groups, entered there with the return receipt type 1810).
     Friend Shared Sub Parties()
         FreshDbJobsTests.Classed(94, "مشتريان پخش", 2)
         If Rows("Select 1 From I_UserTypeDetailClassAllow Where ClassCode = 94 And AllowFlag = 1").Length = 0 Then FreshDbJobsTests.Allow(94)
@@ -16,11 +16,10 @@ Public Class ZenriRiaJobsTests
                                    " Delete From GoodRDBase Where GoodCode In (N'Z9401', N'Z9402') Delete From GRDBHeader Where DetailCode1 = 9401" &
                                    " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where DetailCode = 9401) Delete From GoodRecDlvH Where DetailCode = 9401" &
                                    " Delete From S_ProhibitGoodRet Where GoodCode In (N'Z9401', N'Z9402') Delete From S_CustomerDenyToPromotion Where CustomerID = 9401 Delete From CompanyPersonIdent Where CompanyCode In (9401, 9403) Delete From S_ProhibitGoodSale Where GoodCode In (N'Z9401', N'Z9402')" &
-                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9403) Delete From Good Where GoodCode In (N'Z9401', N'Z9402')" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9402, N'ويزيتور پخش')" &
-                                   " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9401', N'كالاي پخش يك', 1000, 11, 1)" &
-                                   " Insert Into Good (GoodCode, GoodName, SaleFee, CatCode, BatchFlag) Values (N'Z9402', N'كالاي پخش دو', 2000, 11, 1)")
+                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9403)")
                End Sub)
+        If Rows("Select 1 From A_DetailAccIdent Where DetailAccCode = 9402").Length = 0 Then ZenriRiaJobs5Tests.Account(3, 9402, "ويزيتور پخش", 153)
+        ZenriRiaJobs5Tests.Goods()
         ZenriRiaJobs6Tests.TypeGroup(1, "نقدي")
         ZenriRiaJobs6Tests.TypeGiven(1, 1805, 1)
         ZenriRiaJobs6Tests.ReceiptType(1810, "برگشت از فروش")
