@@ -105,7 +105,7 @@ Private Sub m_del_Click(ByVal eventSender As System.Object, ByVal eventArgs As S
     ' PcodeMove is False only while the binding source reloads, and True again before the move to
     ' the first record.
     PcodeMove = False
-    adcPcodeSource.ResetBindings(False)
+    adcPcodeSource.DataSource = SQLLib.UseX("P_personel", "idleavecause is null", Nothing, " pcode", 0, 200, False, 3600)
     PcodeMove = True
     adcPcodeSource.MoveFirst()
     Exit Sub

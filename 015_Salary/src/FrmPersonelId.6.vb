@@ -352,7 +352,7 @@ Partial Friend Class FrmPersonelId
             Tr.Commit()
             MsgBox("عمليات ثبت با موفقيت به اتمام رسيد.")
             PcodeMove = False
-            adcPcodeSource.ResetBindings(False)
+            adcPcodeSource.DataSource = UseX("P_personel", "idleavecause is null", Nothing, " pcode", 0, 200, False, 3600)
             adcPcodeSource.Position = adcPcodeSource.Find("Pcode", Pcode.Text)
             adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position) & "   Of  " & Str(adcPcodeSource.Count)
             PcodeMove = True
