@@ -214,6 +214,15 @@ SELECT R.*, D.DevName, S.StatusName AS lastStatusName, I.RPID, T.RPDsc, I.RowPri
 FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID LEFT JOIN R_StatusType S ON S.DevID = R.DevID AND S.StatusCode = R.lastStatus LEFT JOIN RecPayItem I ON I.idRP = R.idRP
     LEFT JOIN RecPayType T ON T.RPID = I.RPID LEFT JOIN A_DetailAccIdent DA ON DA.DetailAccCode = I.DetailCode1
 GO
+-- Invoices as a receipt or payment on them looks them up (frmRecPay_new, frmStatusChange): remPrice is the price less the rows written on the
+-- invoice (RecPayItem of base type 5 naming its type, year and number); LeavedDate the days from today to its due date (FactDate + MainCredit).
+CREATE VIEW R_vwFactPriceRem
+AS
+SELECT F.TypeNo, F.FinancYear, F.FactNo, F.InvCode, F.DetailCode1, F.DetailCode2,
+    F.FactPrice - ISNULL((SELECT SUM(I.RowPrice) FROM RecPayItem I WHERE I.BaseType = 5 AND I.BaseTypeNo = F.TypeNo AND I.BaseYear = F.FinancYear AND I.BaseNo = F.FactNo), 0) AS remPrice,
+    F.FactDate + ISNULL(F.MainCredit, 0) - DATEDIFF(day, '19710320', GETDATE()) AS LeavedDate
+FROM Fact F
+GO
 -- Inserts the voucher of a device: @Fields/@Values are the caller's column list and values; the number is @ReceiveNo or the next free one of the year and device.
 CREATE PROCEDURE R_spInsertRecPay @DevID smallint, @FinancYear nvarchar(4), @Fields nvarchar(2000), @Values nvarchar(4000), @ReceiveNo int, @UserCode int, @GrpRecNo int
 AS

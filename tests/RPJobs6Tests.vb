@@ -3,10 +3,10 @@ Imports Xunit
 
 ' 007_RP's cash receipt ("دريافت نقدي") on a source of sale invoices.
 Public Class RPJobs6Tests
-    ' A source on sale invoices (type 12) saved on "معرفي منابع" shows the invoice type's text over the invoice number and the credit days.
-    <Fact>
-    Public Sub CashReceiptOnASourceOfSaleInvoicesShowsTheInvoiceTypeOverItsNumber()
+    ' Source 9601 on sale invoices (type 12), its payer the invoice's customer, saved on "معرفي منابع" once.
+    Private Shared Sub Source()
         Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From RecPayType Where RPID = 9601")) > 0 Then Return
         RPJobsTests.FromRibbon("معرفي منابع", 0, Sub(G)
             Dim S = CType(G, RP.frmSUse)
             If S.cmdIns.Text = "اضافه" Then S.cmdIns.PerformClick()
@@ -23,6 +23,12 @@ Public Class RPJobs6Tests
             S.chkDetail1.Checked = True
             Assert.Empty(RPJobsTests.Shown(Sub() S.cmdSave.PerformClick()))
         End Sub)
+    End Sub
+
+    ' A source on sale invoices (type 12) saved on "معرفي منابع" shows the invoice type's text over the invoice number and the credit days.
+    <Fact>
+    Public Sub CashReceiptOnASourceOfSaleInvoicesShowsTheInvoiceTypeOverItsNumber()
+        Source()
         Assert.Equal("5 12 1", String.Join(" ", SQLLib.SelectX("Select BaseType, BaseTypeNo, BaseDetailNo From RecPayType Where RPID = 9601").Rows(0).ItemArray))
         RPJobsTests.FromRibbon("دريافت نقدي", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
@@ -33,5 +39,36 @@ Public Class RPJobs6Tests
             Assert.Empty(Boxes)
             Assert.Equal({"فاكتور فروش", "True", "True"}, Seen)
         End Sub)
+    End Sub
+
+    ' A cash receipt of Price under source 9601 on sale invoice No of 1405 on "دريافت نقدي": the customer and the amount that the invoice's number
+    ' gives, then what the screen said; saved where Save.
+    Friend Shared Function Received(ByVal No As Integer, ByVal Price As Decimal, ByVal Save As Boolean) As String()
+        Source()
+        Dim Seen As String() = Nothing
+        RPJobsTests.FromRibbon("دريافت نقدي", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ntxtPrice.Value = Price
+            Members.Invoke(F, "ntxtPrice_Leave", F.ntxtPrice, EventArgs.Empty)
+            F.Branch.SelectedIndex = 0
+            F.txtRPID.Text = "9601"
+            Members.Invoke(F, "txtRPID_Validating", F.txtRPID, New System.ComponentModel.CancelEventArgs())
+            F.txtBaseYear.Text = "1405" : F.txtBaseNo.Text = CStr(No)
+            Dim Said = RPJobsTests.Shown(Sub() Members.Invoke(F, "txtBaseNo_Leave", F.txtBaseNo, EventArgs.Empty))
+            Seen = {F.DetailCode1.Text, CStr(F.RowPrice.Value)}.Concat(Said).ToArray
+            If Said.Count = 0 And Save Then Seen = Seen.Concat(RPJobsTests.Shown(Sub() F.cmdRowSave.PerformClick())).Concat(RPJobsTests.Shown(Sub() F.cmdSave.PerformClick())).ToArray
+            F.txtRPID.Text = "" ' closing the screen checks the source again
+        End Sub)
+        Return Seen
+    End Function
+
+    ' 9401's invoice of 7000 (its order invoiced on مديريت فروش): a cash receipt of 3000 takes the invoice's customer and 3000 from its number and
+    ' is saved on it; the next receipt, of 10000, is offered the 4000 that remains.
+    <Fact>
+    Public Sub CashReceiptOnASaleInvoiceLeavesTheRemainderForTheNext()
+        Dim No = ZenriRiaJobs5Tests.Sold()
+        Assert.Equal({"9401", "3000", ".ثبت انجام شد"}, Received(No, 3000, True))
+        Assert.Equal({"9401", "4000"}, Received(No, 10000, False))
+        Assert.Equal({"5 12 1405 " & No & " 3000"}, ZenriRiaJobsTests.Rows("Select BaseType, BaseTypeNo, BaseYear, BaseNo, RowPrice From RecPayItem Where RPID = 9601"))
     End Sub
 End Class

@@ -195,7 +195,7 @@ Public Class ZenriRiaJobs5Tests
 
     ' 9401's order of 3 x Z9401 and 2 x Z9402 typed into the quantity dialog with visitor 9402, saved; approved, listed among the approved orders with credit
     ' control, its tick clicked and invoiced. Once; returns the invoice's number.
-    Private Shared Function Sold() As Integer
+    Friend Shared Function Sold() As Integer
         Entered()
         If J.Rows("Select 1 From Fact Where TypeNo = 12 And DetailCode1 = 9401").Length = 0 Then
             J.Screen(Of FrmSalesManager)("مديريت فروش",
