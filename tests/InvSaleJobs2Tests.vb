@@ -33,12 +33,10 @@ Public Class InvSaleJobs2Tests
         If Failed IsNot Nothing Then Throw Failed
         ZenriRiaJobs5Tests.Account(9181, 91801, "فروشگاه البرز", 9181)
         ' The list takes only invoices issued from approved requests (base type 1801), a type no screen enters (BaseType holds 1805 alone on a
-        ' fresh database; the sales manager issues its invoices from 1805 requests): the request and its invoice go in by SQL. So does the receipt
-        ' on the invoice: 007's cash receipt looks its invoice number up in R_vwFactPriceRem, which the database does not have.
+        ' fresh database; the sales manager issues its invoices from 1805 requests): the request and its invoice go in by SQL, the receipt on 007's cash receipt.
         Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
-                                     " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801" &
-                                     " Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, Price, lastStatus) Values (N'1405', 1, 91801, 1, " & DateConvert.DtoN("1405/01/20") & ", 400000, 1)" &
-                                     " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo, Creditdays) Select idRP, N'1405', 91801, 1, 1, 1, 400000, 91801, 12, N'1405', 91801, 0 From RecPay Where ReceiveNo = 91801"))
+                                     " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801"))
+        Assert.Equal({"91801", "400000", ".ثبت انجام شد"}, RPJobs6Tests.Received(91801, 400000, True))
         MainTests.FromRibbon("فروش", "وضعیت فاکتورها",
                              Sub(F)
                                  Dim Grp = C(F, "ChkComboInv")
