@@ -366,7 +366,8 @@ SELECT R.idRP, R.FinancYear, R.DevID, R.ReceiveNo, R.RPCode, R.CheqNo, R.strCheq
 FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID
 GO
 -- The article search (frmSearchDocument): voucher lines of the year between two dates, subsidiary and detail ranges, with the article
--- text in them and/or the amount on either side, on the cost centers checked (@Invs, their codes separated by commas; empty: all).
+-- text in them and/or the amount on either side, on the cost centers checked (@Invs, their codes separated by commas; empty: all) or on none
+-- (012's voucher screen gives its lines no cost center).
 CREATE PROCEDURE AF22_P2 @FromAst int, @ToAst int, @FromDet int, @ToDet int, @FinancYear nvarchar(4), @SDate int, @EDate int, @DocType int,
     @Article nvarchar(500), @Price decimal(18,0), @Invs nvarchar(4000)
 AS
@@ -375,7 +376,7 @@ FROM A_AccDocItems I INNER JOIN A_AccDocuments D ON D.FinancYear = I.FinancYear 
 WHERE I.FinancYear = @FinancYear AND D.DocDate BETWEEN @SDate AND @EDate AND I.AstAccCode BETWEEN @FromAst AND @ToAst
     AND ISNULL(I.DetailAccCode, 0) BETWEEN @FromDet AND @ToDet
     AND (@Article IS NULL OR I.ArticleDesc LIKE N'%' + @Article + N'%') AND (@Price IS NULL OR I.DebtPrice = @Price OR I.CredPrice = @Price)
-    AND (ISNULL(@Invs, '') = '' OR CHARINDEX(',' + CAST(I.DetailAccCode2 AS nvarchar(20)) + ',', ',' + REPLACE(@Invs, ' ', '') + ',') > 0)
+    AND (ISNULL(@Invs, '') = '' OR I.DetailAccCode2 IS NULL OR CHARINDEX(',' + CAST(I.DetailAccCode2 AS nvarchar(20)) + ',', ',' + REPLACE(@Invs, ' ', '') + ',') > 0)
 ORDER BY D.DocDate, I.TempDocNo, I.idRow
 GO
 -- The instruments as frmBankDiffNew looks them up by IdRP (whether one is reconciled before it clears it).

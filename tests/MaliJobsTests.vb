@@ -341,6 +341,43 @@ Public Class MaliJobsTests
             NoVouchers()
         End Try
     End Sub
+    ' A voucher typed on "صدور سند" (its lines have no cost centre) is found by its text on the detail balance's article search, the central warehouse ticked as it opens.
+    <Fact>
+    Public Sub ArticleSearchFindsATypedVoucherLine()
+        FromRibbon("صدور سند", Sub(F)
+            Dim D = CType(F, Mali.frmAccDocuments)
+            Dim No As Integer = 0
+            Try
+                D.TempDocNo.Text = "جديد"
+                Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
+                D.SemiDocDate.Text = "1405/04/12" : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
+                D.DocDesc.Text = "واريز"
+                Assert.Empty(Dialogs.Answering(Sub()
+                                                   Typed(D.fgList, 1, 2, "11101") : Typed(D.fgList, 1, 1, "1001") : Typed(D.fgList, 1, 3, "واريز به صندوق") : Typed(D.fgList, 1, 4, "500")
+                                                   Typed(D.fgList, 2, 2, "61101") : Typed(D.fgList, 2, 1, "1001") : Typed(D.fgList, 2, 5, "500")
+                                               End Sub))
+                Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+                No = CInt(D.TempDocNo.Text)
+                Dim O As New Mali.frmDetOverView With {.MdiParent = F.MdiParent}
+                Dialogs.Answering(Sub() O.Show())
+                O.SDocDate.Text = "1405/04/01" : O.EDocDate.Text = "1405/04/30" : O.AstAccCode.Text = "11101"
+                Dim Found As String() = Nothing
+                Assert.Empty(Dialogs.Answering(Of RP.frmSearchDocument)(Sub() O.Cmdsearch.PerformClick(),
+                    Sub(S)
+                        S.Article.Text = "واريز"
+                        ' Searched after this tick returns, so a message box it shows is answered in turn.
+                        S.BeginInvoke(Sub()
+                                          Members.Invoke(S, "Value_KeyDown", S.Value, New KeyEventArgs(Keys.Enter))
+                                          Found = Rows(S.AnalyseGrid, 0, 1, 2, 3, 4)
+                                          S.Close()
+                                      End Sub)
+                    End Sub))
+                Assert.Equal({No & " 1405/04/12 واريز به صندوق 500 0"}, Found)
+            Finally
+                If No > 0 Then SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No)
+            End Try
+        End Sub)
+    End Sub
     ' The standard line texts: two typed into the list's new row are saved (the list is rewritten), and the screen shows them when opened again.
     <Fact>
     Public Sub StandardLineTextsAreSaved()
