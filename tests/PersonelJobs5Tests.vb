@@ -8,7 +8,8 @@ Public Class PersonelJobs5Tests
         Ui.Run(Sub() TestDb.LoggedIn())
     End Sub
 
-    ' Two staff files saved on a fresh database: the list beside them reads both from P_Personel, and its navigator counts them, standing on the last saved.
+    ' Two staff files saved on a fresh database: the list beside them reads both from P_Personel, and its navigator counts them, standing on the last saved;
+    ' the list's highlighted row follows the navigator: the last saved, then the one before after "<".
     <Fact>
     Public Sub SavedStaffJoinTheList()
         SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9961, N'علي رضايي', 3) " &
@@ -25,8 +26,12 @@ Public Class PersonelJobs5Tests
                                                        Dim GV As DevExpress.XtraGrid.Views.Grid.GridView = Box(F, "GV")
                                                        Shown = Enumerable.Range(0, GV.RowCount).Select(Function(R) GV.GetRowCellDisplayText(R, "Pcode") & " " & GV.GetRowCellDisplayText(R, "Fname") & " " & GV.GetRowCellDisplayText(R, "Lname")).
                                                                Append(Box(F, "BindingNavigatorPositionItem").Text & " " & Box(F, "BindingNavigatorCountItem").Text).ToArray
+                                                       Dim T = CType(Box(F, "Grid"), Control).Controls.OfType(Of DataGridView).First
+                                                       Shown = Shown.Append(T.CurrentRow.Cells(0).FormattedValue).ToArray
+                                                       Box(F, "BindingNavigatorMovePreviousItem").PerformClick()
+                                                       Shown = Shown.Append(T.CurrentRow.Cells(0).FormattedValue).ToArray
                                                    End Sub)
-        Assert.Equal({"9961 علي رضايي", "9962 مريم احمدي", "2 of 2"}, Shown)
+        Assert.Equal({"9961 علي رضايي", "9962 مريم احمدي", "2 of 2", "9962", "9961"}, Shown)
     End Sub
 
     ' A staff file saved, then on the screen opened again called up by its code and deleted: the list reads P_Personel again and no longer holds it, and its count follows.

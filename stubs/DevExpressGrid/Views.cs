@@ -172,7 +172,7 @@ namespace DevExpress.XtraGrid.Views.Base
         // ---- data
         internal IList List { get { EnsureRows(); return list; } }
         internal void DataChanged(bool rebind) { if (rebind) { Unwatch(); focused = InvalidRowHandle; } dirty = true; if (GridControl != null && GridControl.MainView == this) EnsureRows(); }
-        void Unwatch() { if (watched != null) watched.ListChanged -= OnListChanged; watched = null; list = null; }
+        void Unwatch() { if (watched != null) watched.ListChanged -= OnListChanged; watched = null; list = null; if (cm != null) cm.PositionChanged -= OnPosition; cm = null; }
         void OnListChanged(object s, ListChangedEventArgs e)
         {
             if (busy) return;
@@ -205,7 +205,7 @@ namespace DevExpress.XtraGrid.Views.Base
                 if (list == null) { list = ResolveList(); props = null; watched = list as IBindingList; if (watched != null) watched.ListChanged += OnListChanged; if (list != null) RaiseDataSourceChanged(); }
                 if (list != null && props == null) props = ListBindingHelper.GetListItemProperties(list);
                 if (list != null && Columns.Count == 0 && OptionsBehavior.AutoPopulateColumns) PopulateColumns();
-                BuildRows();
+                BuildRows(); WatchCurrency();
                 if (beforeItem != null && list != null) { int h = rows.IndexOf(list.IndexOf(beforeItem)); if (h >= 0) focused = h; }
                 SyncGrid();
             }
@@ -767,6 +767,15 @@ namespace DevExpress.XtraGrid.Views.Base
             var g = GridControl; if (g?.DataSource == null || g.BindingContext == null || focused < 0 || focused >= rows.Count) return;
             try { if (g.BindingContext[g.DataSource, g.DataMember] is CurrencyManager cm && rows[focused] < cm.Count && cm.Position != rows[focused]) cm.Position = rows[focused]; } catch (ArgumentException) { }
         }
+        // and follows it: a move of the position (a navigator, the screen's code) focuses its row; asked only once the grid is on its form, whose binding context it shares
+        CurrencyManager cm;
+        void WatchCurrency()
+        {
+            var g = GridControl; if (cm != null || g?.DataSource == null || !g.IsHandleCreated || g.MainView != this) return;
+            try { cm = g.BindingContext?[g.DataSource, g.DataMember] as CurrencyManager; } catch (ArgumentException) { }
+            if (cm != null) cm.PositionChanged += OnPosition;
+        }
+        void OnPosition(object s, EventArgs e) { if (syncing || showing) return; EnsureRows(); int h = rows.IndexOf(cm.Position); if (h >= 0) FocusedRowHandle = h; }
         internal void UiCurrentCell()
         {
             var t = Shown; if (t == null || showing || t.CurrentCell == null) return;
