@@ -22,29 +22,48 @@ Public Class DataViewTests
         Return Application.OpenForms.OfType(Of T).Single
     End Function
 
-    ' Receipt 9101 and delivery 9101 of warehouse 1, one line of good 1001 each.
-    Private Shared Sub SeedReceiptAndDelivery()
+    ' Receipt and delivery of warehouse 1 described "آرشيو 1" and "آرشيو 2", one line of good 1001 each (5 in, 4 out), entered on their screens
+    ' unless there; returns their numbers.
+    Private Shared Function Entered() As Integer()
         Ui.Run(AddressOf TestDb.LoggedIn)
+        Dim No = Function(T As Integer) CInt(TestDb.Scalar("Select IsNull(Max(RDNo), 0) From GoodRecDlvH Where RDType = " & T & " And Description = N'آرشيو " & T & "'"))
         For Each T In {1, 2}
-            SQLLib.ExecuteX("If Not Exists (Select * From GoodRecDlvH Where RDType = " & T & " And FinancYear = N'1405' And RDNo = 9101) Begin " &
-                            "Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, Description) Values (" & T & ", N'1405', 1, 9101, " & (T * 100 + 1) & ", 20100, N'1405/01/11', N'آرشيو " & T & "') " &
-                            "Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price) Select idRD, RDType, FinancYear, InvCode, RDNo, 1, N'1001', " & (T + 3) & ", 20, " & (T + 3) * 20 & " From GoodRecDlvH Where RDType = " & T & " And FinancYear = N'1405' And RDNo = 9101 End")
+            If No(T) = 0 Then MainTests.FromRibbon("حسابداري انبار", If(T = 1, "رسيد انبار", "حواله انبار"), Sub(F)
+                Dim G = CType(F, frmGoodInOut)
+                GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
+                G.txtDesc.Text = "آرشيو " & T
+                Assert.Empty(GoodInOutTests.Shown(Sub()
+                                                      GoodInOutTests.Typed(G, 1, 5, "1001") : GoodInOutTests.Typed(G, 1, 13, CStr(6 - T))
+                                                      G.cmdSave.PerformClick()
+                                                  End Sub))
+            End Sub)
         Next
-    End Sub
+        Return {No(1), No(2)}
+    End Function
 
+    ' A voucher of two lines (11101 debtor, 61101 creditor, detail 1001 of the class allowed on 014) typed on 012's "صدور سند".
     <Fact>
     Public Sub VoucherArchiveListsTheVoucherAndViewOpensItInTheVoucherScreen()
-        Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("If Not Exists (Select * From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9101) Begin " &
-                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9101, N'سند آرشيو خريد و فروش كالاي انبار مركزي براي دوره اول سال مالي جاري', 20100, N'1405/01/11', 3, 1) " &
-                        "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9101, 11101, N'بدهكار آرشيو', 700, 0) " &
-                        "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9101, 61101, N'بستانكار آرشيو', 0, 700) End")
+        Dim No = 0
+        FreshDbJobs2Tests.WarehousesAllowed()
+        MaliJobsTests.FromRibbon("صدور سند", Sub(F)
+            Dim A = CType(F, Mali.frmAccDocuments)
+            A.TempDocNo.Text = "جديد"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(A.TempDocNo, "OnKeyDown", New KeyEventArgs(Keys.Return))))
+            A.DocDesc.Text = "سند آرشيو خريد و فروش كالاي انبار مركزي براي دوره اول سال مالي جاري"
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               BuyConfigJobsTests.Typed(A.fgList, 1, 2, "11101") : BuyConfigJobsTests.Typed(A.fgList, 1, 1, "1001") : BuyConfigJobsTests.Typed(A.fgList, 1, 3, "بدهكار آرشيو") : BuyConfigJobsTests.Typed(A.fgList, 1, 4, "700")
+                                               BuyConfigJobsTests.Typed(A.fgList, 2, 2, "61101") : BuyConfigJobsTests.Typed(A.fgList, 2, 1, "1001") : BuyConfigJobsTests.Typed(A.fgList, 2, 3, "بستانكار آرشيو") : BuyConfigJobsTests.Typed(A.fgList, 2, 5, "700")
+                                           End Sub))
+            Assert.Equal({".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() A.cmdSave.PerformClick()))
+            No = CInt(A.TempDocNo.Text)
+        End Sub)
         Listed("مرور اسناد", "ArticleDesc", "بستانكار آرشيو", Sub(D)
-            Assert.Equal(2, Enumerable.Range(0, D.EqGrid.RowCount).Count(Function(R) Equals(D.EqGrid.GetRowCellValue(R, "TempDocNo"), 9101)))
+            Assert.Equal(2, Enumerable.Range(0, D.EqGrid.RowCount).Count(Function(R) Equals(D.EqGrid.GetRowCellValue(R, "TempDocNo"), No)))
             Assert.Equal("سند آرشيو خريد و فروش كالاي انبار مركزي براي دوره اول سال مالي جاري", D.EqGrid.GetFocusedRowCellValue("DocDesc"))
             Dim V = Viewed(Of RP.frmDocumentRecodring)(D)
             Try
-                Assert.Equal("9101", V.TempDocNo.Text)
+                Assert.Equal(CStr(No), V.TempDocNo.Text)
                 Assert.Equal({"بدهكار آرشيو", "بستانكار آرشيو"}, {V.fgList.TextMatrix(1, 6), V.fgList.TextMatrix(2, 6)})
             Finally
                 V.Close()
@@ -54,14 +73,14 @@ Public Class DataViewTests
 
     <Fact>
     Public Sub ReceiptAndDeliveryArchivesListTheirVoucherAndViewOpensItInGoodInOut()
-        SeedReceiptAndDelivery()
+        Dim Nos = Entered()
         For Each M In {New With {.Button = "مرور رسيدها", .RDType = 1S}, New With {.Button = "مرور حواله ها", .RDType = 2S}}
-            Listed(M.Button, "RDNo", 9101, Sub(D)
+            Listed(M.Button, "RDNo", Nos(M.RDType - 1), Sub(D)
                 Assert.Equal(M.RDType, D.EqGrid.GetFocusedRowCellValue("RDType"))
                 Assert.Equal("آرشيو " & M.RDType, D.EqGrid.GetFocusedRowCellValue("Description"))
                 Dim V = Viewed(Of frmGoodInOut)(D)
                 Try
-                    Assert.Equal("9101", V.mseRDNo.Text)
+                    Assert.Equal(CStr(Nos(M.RDType - 1)), V.mseRDNo.Text)
                     Assert.Equal("1001", V.vsfGoodList.TextMatrix(1, 5))
                 Finally
                     V.Close()
@@ -90,20 +109,19 @@ Public Class DataViewTests
         End Sub)
     End Sub
 
+    ' The sale invoice of 3 x Z9401 and 2 x Z9402 that 011's sales manager issues with its delivery (ZenriRiaJobs5Tests.Sold).
     <Fact>
     Public Sub InvoiceArchiveListsTheInvoiceWithItsDeliveryAndViewOpensTheInvoice()
-        SeedReceiptAndDelivery()
-        SQLLib.ExecuteX("If Not Exists (Select * From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9101) Begin " &
-                        "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, InvCode, FactPrice, Description) Values (12, N'1405', 9101, 20100, N'1405/01/11', 1, 100, N'فاكتور آرشيو') " &
-                        "Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, Price, RD_UID) Select 12, N'1405', 9101, 1, N'1001', 5, 100, RD_UID From GoodRecDlv Where RDType = 2 And FinancYear = N'1405' And RDNo = 9101 End")
-        Listed("مرور فاكتورها", "FactNo", 9101, Sub(D)
+        Dim No = ZenriRiaJobs5Tests.Sold()
+        Listed("مرور فاكتورها", "GoodCode", "Z9401", Sub(D)
+            Assert.Equal(No, D.EqGrid.GetFocusedRowCellValue("FactNo"))
             Assert.Equal("فاكتور فروش", D.EqGrid.GetFocusedRowCellValue("TypeDsc"))
             Assert.Equal("انبار مركزي", D.EqGrid.GetFocusedRowCellValue("InvName"))
             Dim V = Viewed(Of frmFact)(D)
             Try
-                Assert.Equal("9101", V.FactNo.Text)
-                Assert.Equal("100", V.FactPrice.Text)
-                Assert.Contains("1001", Enumerable.Range(0, V.fgList.Cols).Select(Function(C) V.fgList.TextMatrix(1, C)))
+                Assert.Equal(CStr(No), V.FactNo.Text)
+                Assert.Equal("7000", V.FactPrice.Text)
+                Assert.Contains("Z9401", Enumerable.Range(0, V.fgList.Cols).Select(Function(C) V.fgList.TextMatrix(1, C)))
             Finally
                 V.Close()
             End Try
@@ -128,21 +146,24 @@ Public Class DataViewTests
         End Sub)
     End Sub
 
-    ' The receipt's change log (frmGoodInOut's "changes" button) shows the archive the triggers kept: its insert, then an edit.
+    ' The receipt's change log (frmGoodInOut's "changes" button) shows the archive the triggers kept: its insert, then an edit of its description
+    ' on the screen, which saves the receipt anew (the old one deleted, the new one inserted).
     <Fact>
     Public Sub ReceiptChangeLogListsItsInsertAndItsEdit()
-        SeedReceiptAndDelivery()
-        SQLLib.ExecuteX("Update GoodRecDlvH Set SerialNo = N'S-9101' Where RDType = 1 And FinancYear = N'1405' And RDNo = 9101")
+        Dim No = Entered()(0)
         MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
             Dim G = CType(F, frmGoodInOut)
-            G.mseFinancYear.Text = "1405" : G.txtInvCode.Text = "1" : G.mseRDNo.Text = "9101"
+            G.mseRDNo.Text = CStr(No)
+            Assert.Empty(GoodInOutTests.Shown(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter))))
+            Assert.Empty(GoodInOutTests.Shown(Sub() G.TlbModify.PerformClick()))
+            G.txtDesc.Text = "آرشيو اصلاح شده"
+            Assert.Empty(GoodInOutTests.Shown(Sub() G.cmdSave.PerformClick()))
             Dim Log As New List(Of String)
             Dialogs.Answering(Of frmDataView)(Sub() G.CmdDocChanges.PerformClick(), Sub(D)
-                Log.AddRange(Enumerable.Range(0, D.EqGrid.RowCount).Select(Function(R) Convert.ToString(D.EqGrid.GetRowCellValue(R, "SAction")) & ":" & Convert.ToString(D.EqGrid.GetRowCellValue(R, "SerialNo"))))
+                Log.AddRange(Enumerable.Range(0, D.EqGrid.RowCount).Select(Function(R) Convert.ToString(D.EqGrid.GetRowCellValue(R, "SAction")) & ":" & Convert.ToString(D.EqGrid.GetRowCellValue(R, "Description"))))
                 D.Close()
             End Sub)
-            Assert.Contains("ایجاد:", Log)
-            Assert.Contains("اصلاح:S-9101", Log)
+            Assert.Equal({"ایجاد:آرشيو 1", "ایجاد:آرشيو اصلاح شده", "حذف:آرشيو 1"}, Log.OrderBy(Function(L) L, StringComparer.Ordinal))
         End Sub)
     End Sub
 End Class

@@ -70,9 +70,8 @@ Public Class FreshDbJobs2Tests
         Assert.Equal("940001 رايانه دستگاه", BuyConfigJobsTests.Rows("Select GoodCode, GoodName, CountUnit From Good Where CatCode = 94"))
     End Sub
 
-    ' The warehouses' class ticked for the cash and sales accounts on 014's list; a voucher on 012 then takes detail 1001 on both lines.
-    <Fact>
-    Public Sub DetailClassAllowedOnTheListIsTakenByAVoucher()
+    ' The warehouses' class ticked for the cash and sales accounts (11101, 61101) on 014's list.
+    Friend Shared Sub WarehousesAllowed()
         AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز حسابهاي معين", Sub(F)
             Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "vsfGoodList")
             For Each Acc In {"11101", "61101"}
@@ -80,6 +79,12 @@ Public Class FreshDbJobs2Tests
             Next
             Assert.Equal({"عمليات ثبت به درستي انجام شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
         End Sub)
+    End Sub
+
+    ' The warehouses' class ticked for the cash and sales accounts on 014's list; a voucher on 012 then takes detail 1001 on both lines.
+    <Fact>
+    Public Sub DetailClassAllowedOnTheListIsTakenByAVoucher()
+        WarehousesAllowed()
         Dim No As Integer
         MaliJobsTests.FromRibbon("صدور سند", Sub(F)
             Dim D = CType(F, Mali.frmAccDocuments)

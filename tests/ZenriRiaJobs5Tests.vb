@@ -11,7 +11,7 @@ Public Class ZenriRiaJobs5Tests
     ' made in the good's group tree); their three prices (selling 1000, 2000) on 008's circular, applied; 10 of each received at warehouse 1; customers' class 94
     ' allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the visitors' group (code 153) on the detail account screen; the sale
     ' delivery's type 1803 and the cash type group (014). Entered once.
-    Private Shared Sub Entered()
+    Friend Shared Sub Entered()
         Ui.Run(AddressOf TestDb.LoggedIn)
         If CInt(TestDb.Scalar("Select Count(*) From TypeGroupsAccess Where TypeNo = 1805")) > 0 Then Return
         MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
@@ -195,7 +195,7 @@ Public Class ZenriRiaJobs5Tests
 
     ' 9401's order of 3 x Z9401 and 2 x Z9402 typed into the quantity dialog with visitor 9402, saved; approved, listed among the approved orders with credit
     ' control, its tick clicked and invoiced. Once; returns the invoice's number.
-    Private Shared Function Sold() As Integer
+    Friend Shared Function Sold() As Integer
         Entered()
         If J.Rows("Select 1 From Fact Where TypeNo = 12 And DetailCode1 = 9401").Length = 0 Then
             J.Screen(Of FrmSalesManager)("مديريت فروش",
