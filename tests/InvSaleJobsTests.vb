@@ -403,28 +403,66 @@ Public Class InvSaleJobsTests
         Ui.Run(Sub() Assert.Equal(CDbl(TestDb.Scalar(Lines)), CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'"))))
     End Sub
 
-    ' Logical stock (frmLogicalStock): a good's stock less what open customer requests dated before the day promise out; a click
-    ' on its row opens its movements (frmDetaiLogicStock).
+    ' Logical stock (frmLogicalStock): a good's stock less what open customer requests dated before the day promise out (4 of good 119177,
+    ' entered on "معرفي كالا" in category 11 of ZenriRiaJobs5Tests, asked on "ثبت درخواست کالا" dated 1405/01/05 with the term of a credit
+    ' circular entered on 008's "بخشنامه مدت اعتبار فروش", which lists the goods of category 11 and takes numeric codes); a click on its row
+    ' opens its movements (frmDetaiLogicStock).
     <Fact>
     Public Sub LogicalStockDeductsOpenRequestsBeforeTheDay()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177 Delete From GRDBHeader Where TypeNo = 1805 And FinancYear = N'1405' And RDBaseNo = 9177" &
-                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1805, N'1405', 9177, " & DateConvert.DtoN("1405/01/05") & ", N'1405/01/05', 9171, 1)" &
-                                   " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1805, N'1405', 9177, 1, N'1002', 4)")
-               End Sub)
+        ZenriRiaJobs5Tests.Entered()
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, InvAcc.frmGood)
+            G.cmbCatCode.SelectedValue = 11
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            Dialogs.Answering(Sub() G.Command1.PerformClick())
+            G.GoodCode.Text = "119177"
+            Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter)))
+            G.GoodName.Text = "كالاي درخواست" : G._dcmCountunit_1.Text = "عدد"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+        AssetJobsTests.Screen("خريد", "بخشنامه مدت اعتبار فروش", Sub(F)
+            Dim B = CType(F, Buy.frmCircular)
+            B.ToolStripNew.PerformClick()
+            B.Inv.SelectedIndex = 0
+            B.FlexGood.Row = Enumerable.Range(B.FlexGood.FixedRows, B.FlexGood.Rows - B.FlexGood.FixedRows).Single(Function(X) CStr(B.FlexGood(X, 0)) = "119177")
+            Members.Invoke(B.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            BuyConfigJobsTests.Typed(B.FlexDetail, 1, 2, "1") : BuyConfigJobsTests.Typed(B.FlexDetail, 1, 3, "45")
+            B.mskTodate.Text = "1405/12/29"
+            Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() B.ToolStripSave.PerformClick()))
+        End Sub)
+        MainTests.FromRibbon("انبار", "ثبت درخواست کالا",
+                             Sub(F)
+                                 Try
+                                     Dim GV1 = C(F, "GridView1"), T = CType(C(F, "GoodGrid"), Control).Controls.OfType(Of DataGridView).First
+                                     Dim Col = Function(Caption As String) T.Columns.Cast(Of DataGridViewColumn).Single(Function(K) K.HeaderText = Caption).Index
+                                     C(F, "txtFind").Text = "119177"
+                                     Dim R = Enumerable.Range(0, GV1.RowCount).Single(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = "119177")
+                                     C(F, "StrDate").Text = "1405/01/05"
+                                     InvSaleJobs6Tests.Clicked(T, R, Col("فرجه")) : InvSaleJobs6Tests.Clicked(T, R, Col("فرجه"))
+                                     Dim Ed As Control = GV1.ActiveEditor
+                                     CType(Ed.Controls(0), ComboBox).SelectedIndex = 0
+                                     Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(Ed, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                                     InvSaleJobs6Tests.Clicked(T, R, Col("مقدار")) : InvSaleJobs6Tests.Clicked(T, R, Col("مقدار"))
+                                     T.EditingControl.Text = "4"
+                                     Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(T, "ProcessDialogKey", Keys.Enter)))
+                                     C(F, "DetailCode1").Text = "9177" : C(F, "DetailCode2").Text = "9178"
+                                     Assert.Empty(Dialogs.Answering(Sub() C(F, "TlbSaveAs").PerformClick()))
+                                 Finally
+                                     Dialogs.Answering(Sub() F.Close())
+                                 End Try
+                             End Sub)
+        Assert.Equal({"1405/01/05 119177 4 45*1"}, Rows("Select H.StrDate, B.GoodCode, B.Amount, B.ItemDesc1 From GoodRDBase B Join GRDBHeader H On H.TypeNo = B.TypeNo And H.FinancYear = B.FinancYear And H.RDBaseNo = B.RDBaseNo Where H.TypeNo = 1805 And H.DetailCode1 = 9177"))
         MainTests.FromRibbon("انبار", "موجودي منطقي",
                              Sub(F)
                                  Dim L = C(F, "fgLogicalStock")
-                                 C(F, "TillDate").Text = "1405/01/06" : C(F, "LikeGoodCode").Text = "1002"
+                                 C(F, "TillDate").Text = "1405/01/06" : C(F, "LikeGoodCode").Text = "119177"
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "Command1").PerformClick()))
                                  Assert.Equal(2, L.Rows)
-                                 Assert.Equal({"1002", "4"}, {L.TextMatrix(1, 1), L.TextMatrix(1, 5)})
-                                 Assert.Equal(Val(L.TextMatrix(1, 3)) - 4, Val(L.TextMatrix(1, 6)))
+                                 Assert.Equal({"119177", "0", "4", "-4"}, {L.TextMatrix(1, 1), L.TextMatrix(1, 3), L.TextMatrix(1, 5), L.TextMatrix(1, 6)})
                                  L.Select(1, 1)
                                  Members.Invoke(L, "OnClick", EventArgs.Empty)
                                  Dim D As Object = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmDetaiLogicStock")
-                                 Assert.Equal("مهره فولادي", C(D, "GoodName").Text)
+                                 Assert.Equal("كالاي درخواست", C(D, "GoodName").Text)
                                  D.Close()
                              End Sub)
     End Sub
