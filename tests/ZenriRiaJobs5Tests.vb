@@ -73,7 +73,7 @@ Public Class ZenriRiaJobs5Tests
     ' The goods (Goods), their group 9431 of supplier 9431 (class 95); their three prices (selling 1000, 2000) on 008's circular, applied; 10 of each received at warehouse 1; customers' class 94
     ' allowed to admin, customers 9401 and 9403; visitor 9402 of the staff class 3 in the visitors' group (code 153) on the detail account screen; the sale
     ' delivery's type 1803 and the cash type group (014). Entered once.
-    Private Shared Sub Entered()
+    Friend Shared Sub Entered()
         Ui.Run(AddressOf TestDb.LoggedIn)
         If CInt(TestDb.Scalar("Select Count(*) From TypeGroupsAccess Where TypeNo = 1805")) > 0 Then Return
         Goods()
