@@ -128,22 +128,28 @@ Public Class DataViewTests
         End Sub)
     End Sub
 
-    ' A received cheque whose status went from "in collection" to "collected": the archive shows its last status;
-    ' View looks for an invoice number the row does not carry, so it opens nothing.
+    ' A received cheque entered on 007's "دريافت", its status moved from "in collection" to "collected" on "تغيير وضعيت دريافتي":
+    ' the archive shows its last status; View looks for an invoice number the row does not carry, so it opens nothing.
     <Fact>
     Public Sub StatusChangeArchiveListsTheChequesLastStatus()
-        Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("If Not Exists (Select * From RecPay Where FinancYear = N'1405' And DevID = 2 And ReceiveNo = 9101) Begin " &
-                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate) Values (N'1405', 2, 9101, 1, 20100, N'1405/01/11', 500, 778899, N'1405/02/01') " &
-                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, FinancYear, DevID, ReceiveNo, 1, 20100, N'1405/01/11' From RecPay Where FinancYear = N'1405' And DevID = 2 And ReceiveNo = 9101 " &
-                        "Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, FinancYear, DevID, ReceiveNo, 2, 20110, N'1405/01/21' From RecPay Where FinancYear = N'1405' And DevID = 2 And ReceiveNo = 9101 End")
-        Listed("مرور تغيير وضعيتها", "ReceiveNo", 9101, Sub(D)
+        RPJobsTests.Seeded()
+        Dim No = RPJobsTests.ChequeReceived("778899", 500)
+        RPJobsTests.FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
+            Dim F = CType(G, RP.frmStatusChange)
+            F.txtCheqNo.Text = "778899"
+            Assert.Empty(RPJobsTests.Shown(Sub() F.cmdLoad.PerformClick()))
+            Assert.Empty(RPJobsTests.Shown(Sub() F.cnb1.PerformClick()))
+            Assert.Equal({"اتمام عملیات"}, RPJobsTests.Shown(Sub() F.cmdOk.PerformClick()))
+        End Sub)
+        Listed("مرور تغيير وضعيتها", "ReceiveNo", No, Sub(D)
             Assert.Equal("وصول شده", D.EqGrid.GetFocusedRowCellValue("StatusName"))
             Assert.Equal(778899L, CLng(D.EqGrid.GetFocusedRowCellValue("CheqNo")))
             Dim Before = Application.OpenForms.Count
             Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(D, "MnuGoodRecdlv_Click", D, EventArgs.Empty)))
             Assert.Equal(Before, Application.OpenForms.Count)
         End Sub)
+        ' The payer and the bank go again: 011's invoice above enters its customer 9401 and visitor 9402 on its own screens.
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9412)"))
     End Sub
 
     ' The receipt's change log (frmGoodInOut's "changes" button) shows the archive the triggers kept: its insert, then an edit of its description
