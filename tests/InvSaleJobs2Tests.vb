@@ -8,15 +8,11 @@ Public Class InvSaleJobs2Tests
     End Function
 
     ' Invoice credit days (frmFactCreditDays): a missing delay percentage is refused; then the chosen customer group's invoice issued
-    ' from a request shows what was collected against it, what remains, and the days left to its due date.
+    ' from an approved request (011's sales manager: ZenriRiaJobs5Tests.Sold) shows what was collected against it, what remains, and the days left to its due date.
     <Fact>
     Public Sub InvoiceCreditDaysShowWhatIsCollectedAndWhatRemains()
-        Dim Due = "1405/02/08"
-        FreshDbJobsTests.Classed(9181, "مشتريان پخش", 2)
-        FreshDbJobsTests.Allow(9181)
+        Dim No = ZenriRiaJobs5Tests.Sold()
         ' The list takes only groups under group id 118: the group is made under it on 013's detail groups tree, the customer put in it on the detail account screen.
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From RecPayItem Where BaseNo = 91801 Delete From RecPay Where ReceiveNo = 91801 Delete From Fact Where FactNo = 91801" &
-                                     " Delete From GRDBHeader Where RDBaseNo = 91801 Delete From A_DetailAccIdent Where DetailAccCode = 91801 Delete From A_detailGroup Where groupCode = 9181"))
         Dim Failed As Exception = Nothing
         MainTests.FromRibbon("حسابداري انبار", "ساختار درختي طبقات تفصيل", Sub(F)
             Dim T = CType(F, InvAcc.frmdetailGroup), Root = T.TreeView1.Nodes(0)
@@ -31,19 +27,34 @@ Public Class InvSaleJobs2Tests
                                                                                                                          End Sub, Sub(Ex) Failed = Ex)))
         End Sub)
         If Failed IsNot Nothing Then Throw Failed
-        ZenriRiaJobs5Tests.Account(9181, 91801, "فروشگاه البرز", 9181)
-        ' The list takes only invoices issued from approved requests (base type 1801), a type no screen enters (BaseType holds 1805 alone on a
-        ' fresh database; the sales manager issues its invoices from 1805 requests): the request and its invoice go in by SQL, the receipt on 007's cash receipt.
-        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode) Values (1801, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1)" &
-                                     " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, MainCredit, idGRDB) Select 12, N'1405', 91801, " & DateConvert.DtoN("1405/01/10") & ", N'1405/01/10', 91801, 1, 1000000, 30, idGRDB From GRDBHeader Where TypeNo = 1801 And RDBaseNo = 91801"))
-        Assert.Equal({"91801", "400000", ".ثبت انجام شد"}, RPJobs6Tests.Received(91801, 400000, True))
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
+            Dim L = CType(F, InvAcc.frmDetailClassIdent)
+            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", 94)
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
+                Sub(D)
+                    If TypeOf D Is InvAcc.frmDetailAccIdent Then
+                        Dim A = CType(D, InvAcc.frmDetailAccIdent)
+                        A.BeginInvoke(Sub()
+                                          A.adcdetSource.Position = A.adcdetSource.Find("DetailAccCode", 9401)
+                                          A.cmdMod.PerformClick()
+                                          A.cmdExit.PerformClick()
+                                      End Sub)
+                    ElseIf TypeOf D Is InvAcc.frmDetailAcc Then
+                        Dim E = CType(D, InvAcc.frmDetailAcc)
+                        E.groupCode.Text = "9181"
+                        Members.Invoke(E.groupCode, "OnValidating", New ComponentModel.CancelEventArgs)
+                        E.cmdOk.PerformClick()
+                    End If
+                End Sub))
+        End Sub)
+        Assert.Equal({"9401", "3000", ".ثبت انجام شد"}, RPJobs6Tests.Received(No, 3000, True))
         MainTests.FromRibbon("فروش", "وضعیت فاکتورها",
                              Sub(F)
                                  Dim Grp = C(F, "ChkComboInv")
                                  Dim Items = CType(Grp.Properties.Items, IEnumerable).Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem).ToList
                                  Dim Mine = Items.Single(Function(I) CStr(I.Description) = "مشتريان شمال")
                                  Grp.EditValue = CStr(Mine.Value)
-                                 C(F, "TxtSaleFdate").Text = "1405/01/01" : C(F, "TxtSaleTdate").Text = "1405/01/31"
+                                 C(F, "TxtSaleFdate").Text = Pub1.curDate : C(F, "TxtSaleTdate").Text = Pub1.curDate
                                  C(F, "txtTakhir").Text = "" : C(F, "txtTjil").Text = "1"
                                  Assert.Equal({".درصد تاخیر خالی است"}, Dialogs.Answering(Sub() C(F, "CmdRet").PerformClick()))
                                  C(F, "txtTakhir").Text = "2"
@@ -51,8 +62,9 @@ Public Class InvSaleJobs2Tests
                                  Dim T = CType(C(F, "MGrid").DataSource, DataTable)
                                  Assert.Equal(1, T.Rows.Count)
                                  Dim R = T.Rows(0)
-                                 Assert.Equal({"91801", "400000", "600000", Due}, {CStr(R("FactNo")), CStr(R("RecPrice")), CStr(R("MandehPrice")), CStr(R("SaresidDateStr"))})
-                                 Assert.Equal(DateConvert.DtoN("1405/02/09") - CLng(Pub1.curDateN), CLng(R("TakhirDays")))
+                                 ' The invoice is dated today with no credit days: due the day before, no days left.
+                                 Assert.Equal({CStr(No), "3000", "4000", DateConvert.NtoD(Pub1.curDateN - 1)}, {CStr(R("FactNo")), CStr(R("RecPrice")), CStr(R("MandehPrice")), CStr(R("SaresidDateStr"))})
+                                 Assert.Equal(0L, CLng(R("TakhirDays")))
                              End Sub)
     End Sub
     ' Batches (frmBatch): a good's batch is refused without its number, saved once confirmed with its description, code and
