@@ -173,7 +173,8 @@ FROM Z_UserType T CROSS JOIN FactType F
 LEFT JOIN I_UserTypeFactTypeAllow a ON a.SysCode = T.SysCode AND a.UserTypeCode = T.UserTypeCode AND a.TypeNo = F.TypeNo
 GO
 -- The types whose type groups 011 and 007 read (TypeGroupsAccess): the customer request 1805 (a promise out of the logical stock) and the sale invoice 12;
--- no screen adds a base or invoice type, and 014's access screen lists only the types kept here.
+-- 011's sales manager approves a request as 1801 (named by 006 frmFactAuto); no screen adds a base or invoice type, and 014's access screen lists only the types kept here.
 INSERT INTO BaseType (TypeNo, TypeDsc, LogicStock) VALUES (1805, N'درخواست مشتري', -1)
+INSERT INTO BaseType (TypeNo, TypeDsc) VALUES (1801, N'تایید درخواست مشتری')
 INSERT INTO FactType (TypeNo, TypeDsc) VALUES (12, N'فاكتور فروش')
 GO

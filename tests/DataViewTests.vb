@@ -5,13 +5,13 @@ Imports Xunit
 ' frmDataView, the archive viewer that frmMain's ribbon opens in six modes: it lists the year's archive rows by date,
 ' and its right-click View opens the focused row's document in that document's own screen.
 Public Class DataViewTests
-    ' Opens the mode from the ribbon, lists by date, focuses the row whose Key column holds Value and hands the viewer to Check.
-    Private Shared Sub Listed(ByVal Button As String, ByVal Key As String, ByVal Value As Object, ByVal Check As Action(Of frmDataView))
+    ' Opens the mode from the ribbon, lists by date, focuses the row whose Key column holds Value (and Key2 Value2) and hands the viewer to Check.
+    Private Shared Sub Listed(ByVal Button As String, ByVal Key As String, ByVal Value As Object, ByVal Check As Action(Of frmDataView), Optional ByVal Key2 As String = Nothing, Optional ByVal Value2 As Object = Nothing)
         MainTests.FromRibbon("حسابداري انبار", Button, Sub(F)
             Dim D = CType(F, frmDataView)
             D.RadSelDocType.SelectedIndex = 0
             Assert.Empty(Dialogs.Answering(Sub() D.CmdRet.PerformClick()))
-            D.EqGrid.FocusedRowHandle = Enumerable.Range(0, D.EqGrid.RowCount).Single(Function(R) Equals(D.EqGrid.GetRowCellValue(R, Key), Value))
+            D.EqGrid.FocusedRowHandle = Enumerable.Range(0, D.EqGrid.RowCount).Single(Function(R) Equals(D.EqGrid.GetRowCellValue(R, Key), Value) AndAlso (Key2 Is Nothing OrElse Equals(D.EqGrid.GetRowCellValue(R, Key2), Value2)))
             Check(D)
         End Sub)
     End Sub
@@ -89,24 +89,20 @@ Public Class DataViewTests
         Next
     End Sub
 
+    ' The approved request (1801 no. 1) of 3 x Z9401 and 2 x Z9402 that 011's sales manager makes of 9401's order (ZenriRiaJobs5Tests.Sold).
     <Fact>
     Public Sub BaseArchiveListsTheBaseAndViewOpensItInTheBaseScreen()
-        Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("If Not Exists (Select * From BaseType Where TypeNo = 1801) Insert Into BaseType (TypeNo, TypeDsc) Values (1801, N'درخواست تاييد شده')")
-        SQLLib.ExecuteX("If Not Exists (Select * From GRDBHeader Where TypeNo = 1801 And FinancYear = N'1405' And RDBaseNo = 9101) Begin " &
-                        "Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, InvCode, Description) Values (1801, N'1405', 9101, 20100, N'1405/01/11', 1, N'مبناي آرشيو') " &
-                        "Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount, Fee) Values (1801, N'1405', 9101, 1, N'1002', 4, 10) End")
-        Listed("مرور مبناها", "RDBaseNo", 9101, Sub(D)
-            Assert.Equal("مبناي آرشيو", D.EqGrid.GetFocusedRowCellValue("Description"))
-            Assert.Equal(40.0, CDbl(D.EqGrid.GetFocusedRowCellValue("Price")))
+        ZenriRiaJobs5Tests.Sold()
+        Listed("مرور مبناها", "GoodCode", "Z9401", Sub(D)
+            Assert.Equal({"1", "تایید درخواست مشتری", "9401", "3000"}, {CStr(D.EqGrid.GetFocusedRowCellValue("RDBaseNo")), Convert.ToString(D.EqGrid.GetFocusedRowCellValue("TypeDsc")), CStr(D.EqGrid.GetFocusedRowCellValue("DetailCode1")), CStr(CDbl(D.EqGrid.GetFocusedRowCellValue("Price")))})
             Dim V = Viewed(Of frmGRDB)(D)
             Try
-                Assert.Equal("9101", V.RDBaseNo.Text)
-                Assert.Contains("1002", Enumerable.Range(0, V.fgList.Cols).Select(Function(C) V.fgList.TextMatrix(1, C)))
+                Assert.Equal("1", V.RDBaseNo.Text)
+                Assert.Contains("Z9401", Enumerable.Range(0, V.fgList.Cols).Select(Function(C) V.fgList.TextMatrix(1, C)))
             Finally
                 V.Close()
             End Try
-        End Sub)
+        End Sub, "TypeNo", 1801S)
     End Sub
 
     ' The sale invoice of 3 x Z9401 and 2 x Z9402 that 011's sales manager issues with its delivery (ZenriRiaJobs5Tests.Sold).
