@@ -41,13 +41,14 @@ Public Class RPJobs6Tests
         End Sub)
     End Sub
 
-    ' A cash receipt of Price under source 9601 on sale invoice No of 1405 on "دريافت نقدي": the customer and the amount that the invoice's number
-    ' gives, then what the screen said; saved where Save.
-    Friend Shared Function Received(ByVal No As Integer, ByVal Price As Decimal, ByVal Save As Boolean) As String()
+    ' A cash receipt of Price under source 9601 on sale invoice No of 1405 on "دريافت نقدي" (or a cheque on "دريافت", its boxes filled by Cheque): the
+    ' customer and the amount that the invoice's number gives, then what the screen said; saved where Save.
+    Friend Shared Function Received(ByVal No As Integer, ByVal Price As Decimal, ByVal Save As Boolean, Optional ByVal Cheque As Action(Of RP.frmRecPay_new) = Nothing) As String()
         Source()
         Dim Seen As String() = Nothing
-        RPJobsTests.FromRibbon("دريافت نقدي", 0, Sub(G)
+        RPJobsTests.FromRibbon(If(Cheque Is Nothing, "دريافت نقدي", "دريافت"), 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
+            If Cheque IsNot Nothing Then Cheque(F)
             F.ntxtPrice.Value = Price
             Members.Invoke(F, "ntxtPrice_Leave", F.ntxtPrice, EventArgs.Empty)
             F.Branch.SelectedIndex = 0

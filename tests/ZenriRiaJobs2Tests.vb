@@ -7,37 +7,25 @@ Imports J = Tests.ZenriRiaJobsTests
 
 ' 011's "پخش" screens, continued: promotions and the prize they give on an order, quotas, the pro-forma, reports.
 Public Class ZenriRiaJobs2Tests
-    ' ZenriRiaJobsTests' parties, with supplier 9411 (class 95) whose group 9411 holds Z9401/Z9402, a price of Z9401 and 10 of it received at centre 1; no promotion of 9411 left.
+    ' ZenriRiaJobsTests' parties, with the goods in group 9431 of supplier 9431 (class 95), their prices and 10 of each received at centre 1, entered on
+    ' their screens (ZenriRiaJobs5Tests.Entered); the supplier's particulars row, which the promotions list needs and no screen writes for a
+    ' supplier's class (011's customer screen takes customers' classes, 012's سهامداران kinds 2 and 3); no promotion of 9431 left.
     Private Shared Sub Parties()
         NoPromotion()
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From GoodGroup Where GID = 9411" &
-                                   " Delete From CompanyPersonIdent Where CompanyCode = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
-               End Sub)
+        ZenriRiaJobs5Tests.Entered()
         J.Parties()
-        FreshDbJobsTests.Classed(95, "تامين كنندگان پخش", 11)
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9411)" &
-                                   " Insert Into GoodGroup (GID, GName, Capacity) Values (9411, N'گروه پخش', 9411) Update Good Set GID = 9411, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
-                                   " If Not Exists (Select 1 From GoodCategory Where CatCode = 11) Insert Into GoodCategory (CatCode, CatName) Values (11, N'محصولات')" &
-                                   " Update GoodCategory Set CatclassCode = 1 Where CatCode = 11 And CatclassCode Is Null" &
-                                   " Insert Into GoodPriceTypeH (PId, FromDate) Values (9411, " & DateConvert.DtoN("1405/01/01") & ") Insert Into GoodPriceType (PId, GoodCode, Psprice) Values (9411, N'Z9401', 1000)" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9411, 101, " & DateConvert.DtoN("1405/01/11") & ", N'1405/01/11')" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9411, 1, N'Z9401', 10 From GoodRecDlvH Where RDType = 1 And RDNo = 9411")
-               End Sub)
+        Ui.Run(Sub() SQLLib.ExecuteX("If Not Exists (Select 1 From CompanyPersonIdent Where CompanyCode = 9431) Insert Into CompanyPersonIdent (CompanyCode) Values (9431)"))
     End Sub
 
-    ' No promotion of supplier 9411 nor prize of an order of 9401 left (so no later order is offered its prize), nor its receipt 9411 and price list 9411 (which later costing would meet).
+    ' No promotion of supplier 9431 nor prize of an order of 9401 left (so no later order is offered its prize).
     Private Shared Sub NoPromotion()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From S_SalesPromotion Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Or OrderID In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
-                                   " Delete From S_PromotionPrizeDetails Where PrizeID In (Select PrizeID From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411)))" &
-                                   " Delete From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
-                                   " Delete From S_PromotionConditionBasket Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411))" &
-                                   " Delete From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9411) Delete From S_PromotionHeader Where SupplierID = 9411" &
-                                   " Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDNo = 9411 And RDType = 1) Delete From GoodRecDlvH Where RDNo = 9411 And RDType = 1" &
-                                   " Delete From GoodPriceType Where PId = 9411 Delete From GoodPriceTypeH Where PId = 9411")
+                   SQLLib.ExecuteX("Delete From S_SalesPromotion Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9431) Or OrderID In (Select idGRDB From GRDBHeader Where DetailCode1 = 9401)" &
+                                   " Delete From S_PromotionPrizeDetails Where PrizeID In (Select PrizeID From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9431)))" &
+                                   " Delete From S_PromotionPrizeHeader Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9431))" &
+                                   " Delete From S_PromotionConditionBasket Where ConditionID In (Select ConditionID From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9431))" &
+                                   " Delete From S_PromotionConditions Where PromotionID In (Select PromotionID From S_PromotionHeader Where SupplierID = 9431) Delete From S_PromotionHeader Where SupplierID = 9431")
                End Sub)
     End Sub
 
@@ -71,7 +59,7 @@ Public Class ZenriRiaJobs2Tests
         Loop
     End Sub
 
-    ' A promotion (ليست جوايز و تخفيفات, new) of supplier 9411: 2 or more of Z9401 on a line earn one Z9402 to be chosen; approved, an order of 3 x Z9401
+    ' A promotion (ليست جوايز و تخفيفات, new) of supplier 9431: 2 or more of Z9401 on a line earn one Z9402 to be chosen; approved, an order of 3 x Z9401
     ' offers it in the prize-choice dialog and the order keeps the prize ticked there. A condition without its amount is refused first.
     <Fact>
     Public Sub PromotionGivesTheChosenPrizeOnAnOrder()
@@ -82,7 +70,7 @@ Public Class ZenriRiaJobs2Tests
                 Sub(H)
                     Dialogs.Answering(Of FrmPromotionEntry)(Sub() J.Click(H, "radMenuItem2"),
                         Sub(E)
-                            CType(Members.Field(E, "UCSupplier"), UCSelector).ID = "9411"
+                            CType(Members.Field(E, "UCSupplier"), UCSelector).ID = "9431"
                             CType(Members.Field(E, "txtName"), Control).Text = "جايزه آزمون"
                             CType(Members.Field(E, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
                             CType(Members.Field(E, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
@@ -111,12 +99,12 @@ Public Class ZenriRiaJobs2Tests
                     CType(Members.Field(H, "comboBox1"), ComboBox).SelectedIndex = 1
                     J.Click(H, "radMenuItem1")
                     Loaded(G)
-                    G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("SupplierID").Value) = "9411")
+                    G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("SupplierID").Value) = "9431")
                     Yes(Sub() J.Click(H, "radMenuItem7"))
                     Loaded(G)
                 End Sub)
             Assert.Equal({"1 2 Z9401 2 Z9402 1"}, J.Rows("Select h.PromotionStatus, c.Amount, b.GoodCode, p.PrizeType, d.GoodCode, d.PrizeQty From S_PromotionHeader h Join S_PromotionConditions c On c.PromotionID = h.PromotionID" &
-                                                        " Join S_PromotionConditionBasket b On b.ConditionID = c.ConditionID Join S_PromotionPrizeHeader p On p.ConditionID = c.ConditionID Join S_PromotionPrizeDetails d On d.PrizeID = p.PrizeID Where h.SupplierID = 9411"))
+                                                        " Join S_PromotionConditionBasket b On b.ConditionID = c.ConditionID Join S_PromotionPrizeHeader p On p.ConditionID = c.ConditionID Join S_PromotionPrizeDetails d On d.PrizeID = p.PrizeID Where h.SupplierID = 9431"))
             J.Screen(Of FrmSalesManager)("مديريت فروش",
                 Sub(M)
                     Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),
@@ -194,13 +182,13 @@ Public Class ZenriRiaJobs2Tests
                 CType(Members.Field(H, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
                 J.Click(H, "radMenuItem1")
                 Dim G = CType(Members.Field(H, "gridBasket"), Janus.Windows.GridEX.GridEX)
-                Assert.Equal({"9401 9402 3000"}, Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", {"DetailCode1", "DetailCode2", "SumPrice"}.Select(Function(C) G.GetRow(I).Cells(C).Value))).ToArray)
+                Assert.Equal({"9401 9402 5000"}, Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", {"DetailCode1", "DetailCode2", "SumPrice"}.Select(Function(C) G.GetRow(I).Cells(C).Value))).ToArray)
                 G.Row = 0
                 Assert.Empty(Dialogs.Answering(Sub() J.Click(H, "radMenuItem8")))
                 Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text.EndsWith("235047.rpt"))
                 Dim T = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
                 V.Close()
-                Assert.Equal({"Z9401 3 3000", "Z9402 1 0"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Format("{0} {1} {2}", R("GoodCode"), R("Amount"), R("Price"))).OrderBy(Function(X) X).ToArray)
+                Assert.Equal({"Z9401 3 3000", "Z9402 1 2000"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Format("{0} {1} {2}", R("GoodCode"), R("Amount"), R("Price"))).OrderBy(Function(X) X).ToArray)
             End Sub)
     End Sub
 End Class

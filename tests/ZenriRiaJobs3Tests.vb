@@ -6,14 +6,14 @@ Imports J = Tests.ZenriRiaJobsTests
 
 ' The C# parts, continued: sending to the statistics service (003), the report screens (011), the clearing disk (001), the print count (010).
 Public Class ZenriRiaJobs3Tests
-    ' مديريت فروش, "سامانه تیتک / ارسال حواله ها": the invoice's delivery (1803), with Z9401 whose IRC and GTIN the good keeps, goes to the TTAC stand-in at the
+    ' مديريت فروش, "سامانه تیتک / ارسال حواله ها": the invoice's delivery (1803), with Z9401 whose IRC and GTIN the good screen keeps, customer 9401's GLN typed on his screen, goes to the TTAC stand-in at the
     ' address the setting gives (the good's batch 0 with its expiry date, as the batch screen keeps it); its log keeps the event's id and awaits the service's answer, and the count sent is told.
     <Fact>
     Public Sub DeliveryIsSentToTheStatisticsService()
         NoReceipt()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode = N'Z9401' Insert Into GoodCompInfo (GoodCode, OtherT6, OtherT7) Values (N'Z9401', N'06260001000011', N'1234567890123456')" &
-                                     " Delete From G_GoodBatch Where GoodCode = N'Z9401' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc, UK_strExpireDate) Values (N'1405', N'Z9401', 0, N'-', N'2028/06/30')" &
-                                     " Update Inventory Set Cardnobranch = N'6260001000028' Where InvCode = 1 Update CompanyPersonIdent Set Spec37 = N'6260001000035' Where CompanyCode = 9401"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'Z9401' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc, UK_strExpireDate) Values (N'1405', N'Z9401', 0, N'-', N'2028/06/30')" &
+                                     " Update Inventory Set Cardnobranch = N'6260001000028' Where InvCode = 1"))
+        ZenriRiaJobs4Tests.Edited("9401", "Spec37", "6260001000035")
         J.Invoiced()
         Dim Said As List(Of String) = Nothing
         J.Screen(Of FrmSalesManager)("مديريت فروش",
@@ -32,25 +32,27 @@ Public Class ZenriRiaJobs3Tests
     End Sub
 
     ' ZenriRiaJobsTests' parties and 9401's invoice of 7000 (3 x Z9401, 2 x Z9402); 9401 in customer group "گروه آزمون"; a cheque of 3000 (940101) received from him
-    ' against the invoice, due in ten days, in its first state (as the receipt screen keeps it); returns the invoice's number.
+    ' against the invoice on 007's "دريافت" (RPJobs6Tests.Received), due on the invoice's day (a later day is refused: the receipt finds no credit days for
+    ' the customer at its save and the settings allow none); returns the invoice's number.
     Private Shared Function InvoicedAndPartPaid() As Integer
         NoReceipt()
-        Ui.Run(Sub() SQLLib.ExecuteX("Update CompanyPersonIdent Set EMail = N'گروه آزمون' Where CompanyCode = 9401"))
+        ZenriRiaJobs4Tests.Edited("9401", "EMail", "گروه آزمون")
         Dim No = J.Invoiced()
-        Ui.Run(Sub()
-                   Dim N = DateConvert.DtoN(Pub1.curDate)
-                   SQLLib.ExecuteX("Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, StatusDate, StrStatusDate, Price, lastStatus, DetailCode2, cheqDate, strCheqDate, CheqNo, BankName, Account, RPPerson)" &
-                                   " Values (N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "', " & N & ", N'" & Pub1.curDate & "', 3000, 1, 9402, " & (N + 10) & ", N'" & DateConvert.NtoD(N + 10) & "', 940101, N'بانك ملت', N'1234567', N'مشتري پخش')" &
-                                   " Insert Into RecPayItem (idRP, FinancYear, ReceiveNo, DevID, RPCode, RPID, RowPrice, DetailCode1, BaseTypeNo, BaseYear, BaseNo) Select idRP, N'1405', 9401, 2, 1, 1, 3000, 9401, 12, N'1405', " & No & " From RecPay Where DevID = 2 And ReceiveNo = 9401" &
-                                   " Insert Into R_RPStatus (idRP, FinancYear, DevID, ReceiveNo, StatusCode, StatusDate, StrStatusDate) Select idRP, N'1405', 2, 9401, 1, " & N & ", N'" & Pub1.curDate & "' From RecPay Where DevID = 2 And ReceiveNo = 9401")
-               End Sub)
+        Assert.Equal({"9401", "3000", ".ثبت انجام شد"}, RPJobs6Tests.Received(No, 3000, True, Sub(F)
+                                                                                           F.CheqNo.Text = "940101"
+                                                                                           F.BankName.SelectedValue = "بانك ملت"
+                                                                                           F.Account.Text = "1234567"
+                                                                                           F.SerialNo.Text = "9988776600940101"
+                                                                                           F.StrCheqDate.Text = Pub1.curDate
+                                                                                       End Sub))
         Return No
     End Function
 
     ' ZenriRiaJobsTests' parties, without the cheque InvoicedAndPartPaid receives (which would fall on the next invoice of the same number).
     Private Shared Sub NoReceipt()
+        ZenriRiaJobs5Tests.Entered()
         J.Parties()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where ReceiveNo = 9401 And DevID = 2 Delete From RecPayItem Where ReceiveNo = 9401 And DevID = 2 Delete From RecPay Where ReceiveNo = 9401 And DevID = 2"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_RPStatus Where idRP In (Select idRP From RecPay Where DevID = 2 And CheqNo = 940101) Delete From RecPayItem Where idRP In (Select idRP From RecPay Where DevID = 2 And CheqNo = 940101) Delete From RecPay Where DevID = 2 And CheqNo = 940101"))
     End Sub
 
     ' A grid's rows as the named cells' values (amounts to two places) joined by spaces.
@@ -58,8 +60,8 @@ Public Class ZenriRiaJobs3Tests
         Return Enumerable.Range(0, G.RowCount).Select(Function(I) String.Join(" ", Cols.Select(Function(C) G.GetRow(I).Cells(C).Value).Select(Function(V) Convert.ToString(If(TypeOf V Is Double, Math.Round(CDbl(V), 2), V))))).ToArray
     End Function
 
-    ' گزارش تاخیر و تعجیل over the working day, group "گروه آزمون" ticked, 2% a month for delay: 9401's invoice with the cheque received on it (due 10 days after
-    ' the invoice, so a charge of 10/30 x 2% x 3000 = 20) and the 4000 still owed; by customer, 7000 sold, 3000 received, 4000 owed.
+    ' گزارش تاخیر و تعجیل over the working day, group "گروه آزمون" ticked, 2% a month for delay: 9401's invoice with the cheque received on it (due on the
+    ' invoice's day, so no charge) and the 4000 still owed; by customer, 7000 sold, 3000 received, 4000 owed.
     <Fact>
     Public Sub DelayAndEarlyPaymentReportListsTheInvoicesReceiptsAndWhatIsOwed()
         Dim No = InvoicedAndPartPaid()
@@ -72,7 +74,7 @@ Public Class ZenriRiaJobs3Tests
                 Assert.Equal({"گروه آزمون"}, Lines(G, "email"))
                 G.GetRow(0).Cells(0).Value = True
                 Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
-                Assert.Equal({No & " 0 940101 3000 10 20", No & " 1  0 0 0"}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "CheqNo", "rowPrice", "Creditdays", "CalAmount"))
+                Assert.Equal({No & " 0 940101 3000 0 0", No & " 1  0 0 0"}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "CheqNo", "rowPrice", "Creditdays", "CalAmount"))
                 Assert.Equal({"9401 7000 3000 4000"}, Lines(CType(Members.Field(R, "gridRaas"), Janus.Windows.GridEX.GridEX), "DetailCode1", "FactPrice", "Paid", "MandehPrice"))
             End Sub)
     End Sub
@@ -123,22 +125,10 @@ Public Class ZenriRiaJobs3Tests
             End Sub)
     End Sub
 
-    ' 9401's invoice (3 x Z9401 for 3000, 2 x Z9402 for 4000) with its goods in group 9431 of supplier 9431 (class 95), priced on the price list from
-    ' 1405/01/01 (buying 800 / 1600, selling 1000 / 2000), 10 x Z9401 received at centre 1 before it; the sale delivery's type (1803) defined, as the
-    ' voucher types screen keeps it.
+    ' 9401's invoice (3 x Z9401 for 3000, 2 x Z9402 for 4000) with its goods in group 9431 of supplier 9431 (class 95), priced on 008's circular
+    ' (buying 800 / 1600, selling 1000 / 2000), 10 of each received at centre 1 before it, the sale delivery's type (1803): entered on their screens (ZenriRiaJobs5Tests.Entered).
     Friend Shared Sub SuppliedAndInvoiced()
         NoReceipt()
-        FreshDbJobsTests.Classed(95, "تامين كنندگان پخش", 11)
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRecDlv Where idRD In (Select idRD From GoodRecDlvH Where RDType = 1 And RDNo = 9431) Delete From GoodRecDlvH Where RDType = 1 And RDNo = 9431" &
-                                     " Delete From GoodPriceType Where PId = 9431 Delete From GoodPriceTypeH Where PId = 9431 Delete From GoodGroup Where GID = 9431" &
-                                     " Delete From CompanyPersonIdent Where CompanyCode = 9431 Delete From A_DetailAccIdent Where DetailAccCode = 9431 Delete From GoodRDType Where RecDlvType = 1803" &
-                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9431, N'تامين كننده پخش', 95) Insert Into CompanyPersonIdent (CompanyCode) Values (9431)" &
-                                     " Insert Into GoodGroup (GID, GName, Capacity) Values (9431, N'گروه پخش', 9431) Update Good Set GID = 9431, UnitsRatio = 1 Where GoodCode In (N'Z9401', N'Z9402')" &
-                                     " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1803, N'حواله فروش پخش', 2)" &
-                                     " Insert Into GoodPriceTypeH (PId, FromDate) Values (9431, " & DateConvert.DtoN("1405/01/01") & ")" &
-                                     " Insert Into GoodPriceType (PId, GoodCode, Pfprice, Psprice) Values (9431, N'Z9401', 800, 1000), (9431, N'Z9402', 1600, 2000)" &
-                                     " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate, DetailCode) Values (1, N'1405', 1, 9431, 101, " & DateConvert.DtoN("1405/01/11") & ", N'1405/01/11', 9431)" &
-                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BatchNo, BatchYear) Select idRD, 1, N'1405', 1, 9431, 1, N'Z9401', 10, 800, 8000, 0, N'1405' From GoodRecDlvH Where RDType = 1 And RDNo = 9431"))
         J.Invoiced()
     End Sub
 
@@ -176,12 +166,12 @@ Public Class ZenriRiaJobs3Tests
             Sub(R) Assert.Equal({"Z9401 9431 3 3000 2", "Z9402 9431 2 4000 1"}, Lines(Grid(R, "gridEX2"), "GoodCode", "Capacity", "SumAmount", "SumPrice", "RankPrice").OrderBy(Function(X) X)))
     End Sub
 
-    ' گزارش فروش و موجودی در سطح مراکز و کالا: centre 1 sold 7000 and holds 7 x Z9401 bought at 800.
+    ' گزارش فروش و موجودی در سطح مراکز و کالا: centre 1 sold 7000 and holds 7 x Z9401 bought at 800 and 8 x Z9402 at 1600.
     <Fact>
     Public Sub CentresSalesAndStockReportSumsTheSalesAndTheStock()
         SuppliedAndInvoiced()
         Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesAndStockOnInvCode)("گزارش فروش و موجودی در سطح مراکز و کالا", Sub(R) Return,
-            Sub(R) Assert.Equal({"1 7000 5600"}, Lines(Grid(R, "gridBasket"), "InvCode", "SumPrice", "StockBuyPrice")))
+            Sub(R) Assert.Equal({"1 7000 18400"}, Lines(Grid(R, "gridBasket"), "InvCode", "SumPrice", "StockBuyPrice")))
     End Sub
 
     ' کاردکس تعدادی و ریالی: Z9401 delivered on its sale (1803), 3 for 3000.
@@ -197,7 +187,7 @@ Public Class ZenriRiaJobs3Tests
     Public Sub StockPrizesAndSalesReportListsEachGoodsSales()
         SuppliedAndInvoiced()
         Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptPromotionAndSales)("گزارش موجودی - جوایز - فروش", Sub(R) CType(Members.Field(R, "rdbAll"), RadioButton).Checked = True,
-            Sub(R) Assert.Equal({"9431 Z9401 3 3000 7", "9431 Z9402 2 4000 -2"}, Lines(Grid(R, "gridLine"), "DetailAccCode", "goodcode", "sAmount", "sPrice", "stock").OrderBy(Function(X) X)))
+            Sub(R) Assert.Equal({"9431 Z9401 3 3000 7", "9431 Z9402 2 4000 8"}, Lines(Grid(R, "gridLine"), "DetailAccCode", "goodcode", "sAmount", "sPrice", "stock").OrderBy(Function(X) X)))
     End Sub
 
     ' گزارش گردش کالا of Z9401: the centre it moved at (its receipt and its sale delivery).
@@ -208,16 +198,16 @@ Public Class ZenriRiaJobs3Tests
             Sub(R) Assert.Equal({"1"}, Lines(Grid(R, "gridInv"), "InvCode")))
     End Sub
 
-    ' گزارش خرید و فروش ماهیانه: this month's sales of each good and the 10 x Z9401 bought in the first month.
+    ' گزارش خرید و فروش ماهیانه: this month's sales of each good and what is left of the 10 of each bought in it.
     <Fact>
     Public Sub MonthlyReportSetsEachGoodsSalesInItsMonth()
         SuppliedAndInvoiced()
         Dim M = Pub1.curDate.Substring(5, 2)
         Report(Of ZenriRia.DistributionSystem.Reports.Stock.FrmRptSaleAndBuyOverMonth)("گزارش خرید و فروش ماهیانه", Sub(R) Return,
-            Sub(R) Assert.Equal({"Z9401 3 3000 10", "Z9402 2 4000 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "SumAmount" & M, "SumPrice" & M, "BuyAmount01").OrderBy(Function(X) X)))
+            Sub(R) Assert.Equal({"Z9401 3 3000 7", "Z9402 2 4000 8"}, Lines(Grid(R, "gridProd"), "GoodCode", "SumAmount" & M, "SumPrice" & M, "BuyAmount" & M).OrderBy(Function(X) X)))
     End Sub
 
-    ' موجودی مرکز توزیع: centre 1's row double-clicked lists its goods with their stock (7 x Z9401 left; 2 x Z9402 delivered without a receipt).
+    ' موجودی مرکز توزیع: centre 1's row double-clicked lists its goods with their stock (7 x Z9401 and 8 x Z9402 left).
     <Fact>
     Public Sub CentresStockListsItsGoods()
         SuppliedAndInvoiced()
@@ -226,7 +216,7 @@ Public Class ZenriRiaJobs3Tests
                 Dim G = Grid(R, "gridInv")
                 G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CInt(G.GetRow(I).Cells("InvCode").Value) = 1)
                 Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, G.Row))))
-                Assert.Equal({"Z9401 7 0", "Z9402 -2 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "stock", "BlockAmount").Where(Function(X) X.StartsWith("Z94")).OrderBy(Function(X) X))
+                Assert.Equal({"Z9401 7 0", "Z9402 8 0"}, Lines(Grid(R, "gridProd"), "GoodCode", "stock", "BlockAmount").Where(Function(X) X.StartsWith("Z94")).OrderBy(Function(X) X))
             End Sub)
     End Sub
 
@@ -292,7 +282,7 @@ Public Class ZenriRiaJobs3Tests
                         CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
                     End Sub)
             End Sub)
-        Dim Due = DateConvert.NtoD(DateConvert.DtoN(Pub1.curDate) + 10).Replace("/", "").Substring(2)
+        Dim Due = Pub1.curDate.Replace("/", "").Substring(2)
         Assert.Equal({"123456" & "0000654321" & "940101" & "12" & "00001234" & "18" & "0000000003000" & Due & "0001234567"}, IO.File.ReadAllLines(Path))
     End Sub
 

@@ -20,20 +20,25 @@ Public Class ZenriRiaJobs4Tests
         Return F.GetChildAtPoint(F.PointToClient(C.PointToScreen(New Point(R.X + R.Width \ 2, R.Y + R.Height \ 2))))
     End Function
 
+    ' Customer Code's row listed on "تعریف مشتریان", edited: his particular Field typed and saved.
+    Friend Shared Sub Edited(ByVal Code As String, ByVal Field As String, ByVal Value As String)
+        J.Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
+            Sub(H)
+                Dialogs.Answering(Sub() J.Click(H, "radMenuItem1"))
+                Dim G = CType(Members.Field(H, "gridBatch"), Janus.Windows.GridEX.GridEX)
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailAccCode").Value) = Code)
+                J.Click(H, "radMenuItem3")
+                J.EnterCustomer("", "", Field, Value)
+            End Sub)
+    End Sub
+
     ' New order (مديريت فروش, new), visitor 9402 put in the visitors' group on the detail account screen and made 9401's on "تعریف مشتریان": a click on
     ' the centre, visitor and customer boxes and on the goods' first row reaches them; each picked with its button, two goods in the basket, saved;
     ' approved, its tick clicked among the approved orders and invoiced: a sale invoice of 7000.
     <Fact>
     Public Sub OrderIsEnteredOnItsBoxesApprovedAndInvoiced()
         J.Parties()
-        J.Screen(Of ZenriRia.DistributionSystem.Customer.FrmCustomerHeader)("تعریف مشتریان",
-            Sub(H)
-                Dialogs.Answering(Sub() J.Click(H, "radMenuItem1"))
-                Dim G = CType(Members.Field(H, "gridBatch"), Janus.Windows.GridEX.GridEX)
-                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailAccCode").Value) = "9401")
-                J.Click(H, "radMenuItem3")
-                J.EnterCustomer("", "", "ActArea", "9402")
-            End Sub)
+        Edited("9401", "ActArea", "9402")
         J.Screen(Of FrmSalesManager)("مديريت فروش",
             Sub(M)
                 Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),

@@ -8,7 +8,7 @@ Imports J = Tests.ZenriRiaJobsTests
 ' 011 on a fresh database with its rows entered on the screens (issue 38): the visitor, the quantity of a good without a second unit, the order to its return, 005's sales-manager window.
 Public Class ZenriRiaJobs5Tests
     ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit, their batch box ticked (011's goods lookups
-    ' list only such), in goods group 9431 (made in the good's group tree). Entered unless Z9401 is there.
+    ' list only such), in goods group 9431 (made in the good's group tree); Z9401's GTIN and IRC in its sixth and seventh texts. Entered unless Z9401 is there.
     Friend Shared Sub Goods()
         If J.Rows("Select 1 From Good Where GoodCode = N'Z9401'").Length > 0 Then Return
         MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
@@ -64,6 +64,7 @@ Public Class ZenriRiaJobs5Tests
                 End If
                 G._dcmCountunit_1.Text = "عدد"
                 G.BatchFlg.Checked = True
+                If Gd(0) = "Z9401" Then G._OtherT_6.Text = "06260001000011" : G._OtherT_7.Text = "1234567890123456"
                 G.GoodName.Text = Gd(1)
                 Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
             End Sub)
