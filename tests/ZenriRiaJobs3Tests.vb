@@ -6,15 +6,29 @@ Imports J = Tests.ZenriRiaJobsTests
 
 ' The C# parts, continued: sending to the statistics service (003), the report screens (011), the clearing disk (001), the print count (010).
 Public Class ZenriRiaJobs3Tests
-    ' مديريت فروش, "سامانه تیتک / ارسال حواله ها": the invoice's delivery (1803), with Z9401 whose IRC and GTIN the good screen keeps, customer 9401's GLN typed on his screen, goes to the TTAC stand-in at the
-    ' address the setting gives (the good's batch 0 with its expiry date, as the batch screen keeps it); its log keeps the event's id and awaits the service's answer, and the count sent is told.
+    ' مديريت فروش, "سامانه تیتک / ارسال حواله ها": the invoice's delivery (1803), with Z9401 whose IRC and GTIN the good screen keeps, goes to the TTAC
+    ' stand-in at the address the setting gives, with centre 1's branch card (on "معرفي شعبه /انبار"), customer 9401's GLN (on "تعریف مشتریان") and the
+    ' good's batch 0 (written by the invoicing) given its expiry on "تعريف سري ساخت"; its log keeps the event's id and awaits the service's answer, and
+    ' the count sent is told.
     <Fact>
     Public Sub DeliveryIsSentToTheStatisticsService()
         NoReceipt()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'Z9401' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc, UK_strExpireDate) Values (N'1405', N'Z9401', 0, N'-', N'2028/06/30')" &
-                                     " Update Inventory Set Cardnobranch = N'6260001000028' Where InvCode = 1"))
+        MainTests.FromRibbon("حسابداري انبار", "معرفي شعبه /انبار", Sub(F)
+            Dim W = CType(F, InvAcc.frmInv), B = CType(Members.Field(W, "_adcInventorySource"), BindingSource)
+            B.Position = B.Find("InvCode", 1)
+            W.txtCardnobranch.Text = "6260001000028"
+            Assert.Empty(Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+        End Sub)
         ZenriRiaJobs4Tests.Edited("9401", "Spec37", "6260001000035")
         J.Invoiced()
+        MainTests.FromRibbon("انبار", "تعريف سري ساخت", Sub(F)
+            Dim C = Function(N As String) Members.Field(F, "_" & N)
+            C("GoodCode").Text = "Z9401" : Members.Invoke(C("GoodCode"), "OnLeave", EventArgs.Empty)
+            C("BatchNo").Text = "0" : Members.Invoke(C("BatchNo"), "OnLeave", EventArgs.Empty)
+            C("mseExpireDate").Text = "1407/04/09"
+            Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C("cmdSave").PerformClick()))
+        End Sub)
+        Assert.Equal({"2028/06/29"}, J.Rows("Select UK_strExpireDate From G_GoodBatch Where GoodCode = N'Z9401' And BatchNo = 0"))
         Dim Said As List(Of String) = Nothing
         J.Screen(Of FrmSalesManager)("مديريت فروش",
             Sub(M)
@@ -111,9 +125,12 @@ Public Class ZenriRiaJobs3Tests
     End Sub
 
     ' گزارش کلی مالی و خزانه, the received cheques' device ticked, by their last state: the cheque received against 9401's invoice, still being collected.
+    ' The report lists cheques of a second detail only, which the receipt screen asks of a received cheque where its device has Detail2Name, which no
+    ' screen writes: his visitor is given as that detail by SQL.
     <Fact>
     Public Sub FinanceReportListsTheChequeReceivedOnTheInvoice()
         InvoicedAndPartPaid()
+        Ui.Run(Sub() SQLLib.ExecuteX("Update RecPay Set DetailCode2 = 9402 Where DevID = 2 And CheqNo = 940101"))
         J.Screen(Of ZenriRia.DistributionSystem.Reports.Payment.FrmRptPaymentAll)("گزارش کلی مالی و خزانه",
             Sub(R)
                 Dim D = CType(Members.Field(R, "gridChequeDev"), Janus.Windows.GridEX.GridEX)
@@ -221,9 +238,12 @@ Public Class ZenriRiaJobs3Tests
     End Sub
 
     ' گزارش کلی تامین کنندگان over the working day: supplier 9431's sales of the goods of his batches received (3 x Z9401 for 3000) and his stock (7 x Z9401).
+    ' The report matches sales to receipts by batch and the invoicing delivers batch 0: Z9401's receipt is put in batch 0 by SQL (its receipt type's
+    ' batch flag, the batch and the receipt's batch column are not yet entered on their screens).
     <Fact>
     Public Sub SuppliersReportSumsTheSalesOfTheGoodsReceivedFromHim()
         SuppliedAndInvoiced()
+        Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set BatchNo = 0, BatchYear = N'1405' Where RDType = 1 And GoodCode = N'Z9401' And BatchNo Is Null"))
         Report(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptTotalSupplier)("گزارش کلی تامین کنندگان", Sub(R) Return,
             Sub(R) Assert.Equal({"9431 3000 3000 7"}, Lines(Grid(R, "gridProd"), "DetailAccCode", "SalesPriceA", "SumSalesPrice", "StockA")))
     End Sub
@@ -252,15 +272,15 @@ Public Class ZenriRiaJobs3Tests
             Sub(R) Assert.Equal({Pub1.curDate & " 7000 -1000 6000 100 3000"}, Lines(Grid(R, "gridInv"), "StrDate", "Price", "RetPrice", "SumPrice", "RetPer", "VPrice")))
     End Sub
 
-    ' ساخت دیسک کلر (دريافت و پرداخت) for the Tejarat duty bank: loading before a duty bank is chosen is refused; depositor 9412 typed (his account and branch
-    ' found), the cheque received on 9401's invoice loaded, ticked, its branch code typed and saved: the clearing file holds its fixed-width line.
+    ' ساخت دیسک کلر (دريافت و پرداخت) for the Tejarat duty bank: loading before a duty bank is chosen is refused; depositor 9412 (a bank's detail account
+    ' entered on its screen; its account and branch in R_BankAccount, which no screen writes) typed (his account and branch found), the cheque received on 9401's invoice loaded, ticked, its branch code typed and saved: the clearing file holds its fixed-width line.
     <Fact>
     Public Sub ClearingDiskWritesTheTickedChequesLine()
         InvoicedAndPartPaid()
         Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i23-Cftb.dat")
         IO.File.Delete(Path)
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_BankAccount Where DetailAccCode = 9412 Delete From A_DetailAccIdent Where DetailAccCode = 9412" &
-                                     " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9412, N'شركت پخش') Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9412, N'654321', N'123456')"))
+        ZenriRiaJobs5Tests.Account(26, 9412, "شركت پخش")
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9412, N'654321', N'123456')"))
         MainTests.FromRibbon("دريافت و پرداخت", "ساخت دیسک کلر",
             Sub(F)
                 Assert.Equal({"ابتدا باید بانک عهده انتخاب شود"}, Dialogs.Answering(Sub() J.Click(F, "btnLoad")))

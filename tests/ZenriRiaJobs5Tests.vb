@@ -126,8 +126,8 @@ Public Class ZenriRiaJobs5Tests
         ZenriRiaJobs6Tests.TypeGiven(2, 1810, 1)
     End Sub
 
-    ' Detail account Code (Desc) of class Cls in the detail group of code Group, entered from the class's accounts list on "معرفي طبقات تفصیل".
-    Friend Shared Sub Account(ByVal Cls As Integer, ByVal Code As Integer, ByVal Desc As String, ByVal Group As Integer)
+    ' Detail account Code (Desc) of class Cls in the detail group of code Group (if given), entered from the class's accounts list on "معرفي طبقات تفصیل".
+    Friend Shared Sub Account(ByVal Cls As Integer, ByVal Code As Integer, ByVal Desc As String, Optional ByVal Group As Integer = 0)
         MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
             Dim L = CType(F, frmDetailClassIdent)
             L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", Cls)
@@ -143,8 +143,10 @@ Public Class ZenriRiaJobs5Tests
                         Dim E = CType(D, frmDetailAcc)
                         E.DetailAccCode.Text = CStr(Code)
                         E.DetailAccDesc.Text = Desc
-                        E.groupCode.Text = CStr(Group)
-                        Members.Invoke(E.groupCode, "OnValidating", New ComponentModel.CancelEventArgs)
+                        If Group <> 0 Then
+                            E.groupCode.Text = CStr(Group)
+                            Members.Invoke(E.groupCode, "OnValidating", New ComponentModel.CancelEventArgs)
+                        End If
                         E.cmdOk.PerformClick()
                     End If
                 End Sub))
