@@ -215,7 +215,8 @@ Public Class ZenriRiaJobs3Tests
             Sub(R) Assert.Equal({"1"}, Lines(Grid(R, "gridInv"), "InvCode")))
     End Sub
 
-    ' گزارش خرید و فروش ماهیانه: this month's sales of each good and what is left of the 10 of each bought in it.
+    ' گزارش خرید و فروش ماهیانه: this month's sales of each good and its purchase side (the 10 of each received less
+    ' those delivered).
     <Fact>
     Public Sub MonthlyReportSetsEachGoodsSalesInItsMonth()
         SuppliedAndInvoiced()
