@@ -173,13 +173,7 @@ Public Class InvAccCosting4Tests
                                                    Dim Seen As New HashSet(Of Form)
                                                    F.CmdDelAndSave.PerformClick()
                                                    Do While F.BackgroundWorker1.IsBusy
-                                                       ' The worker's thread adds its message box to the open forms while they may be read here: read again on the next turn.
-                                                       Dim Open As Form() = {}
-                                                       Try
-                                                           Open = Application.OpenForms.Cast(Of Form).ToArray()
-                                                       Catch Ex As Exception When TypeOf Ex Is InvalidOperationException OrElse TypeOf Ex Is IndexOutOfRangeException
-                                                       End Try
-                                                       For Each B As Form In Open
+                                                       For Each B As Form In Application.OpenForms.Cast(Of Form).ToList()
                                                            If B.GetType.Name.Contains("MessageBox") AndAlso B.IsHandleCreated AndAlso Seen.Add(B) Then B.BeginInvoke(New MethodInvoker(AddressOf B.Close))
                                                        Next
                                                        Application.DoEvents()
@@ -200,7 +194,8 @@ Public Class InvAccCosting4Tests
                            Assert.Equal(1, CInt(TestDb.Scalar("Select DocFlag From GoodPriceTypeH Where PId = 9745")))
                            F.CmdRet.PerformClick()
                            Assert.Equal("False", F.fglist.TextMatrix(1, 1))
-                           Ctl(Of CheckBox)(F, "ChkAll").Checked = True
+                           ' Found by its field: a search of the form's controls here (Controls.Find) once came back empty, while the worker's thread had been at the grid.
+                           CType(Members.Field(F, "_ChkAll"), CheckBox).Checked = True
                            Posted(F)
                            Assert.Equal("1118/1405/09/20/9745-1/0/120/1", Adjusted())
                            F.TxtTdate.Text = "1405/12/29"
