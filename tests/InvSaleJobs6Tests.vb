@@ -8,6 +8,22 @@ Public Class InvSaleJobs6Tests
         Return Members.Field(F, "_" & Name)
     End Function
 
+    ' Row R of the request's goods grid (GridView1 over its table T) given term Term from the row's list (the list checked against Terms where given)
+    ' and quantity Qty, each cell clicked twice and typed into as the user does.
+    Friend Shared Sub Line(ByVal F As Object, ByVal T As DataGridView, ByVal R As Integer, ByVal Term As String, ByVal Qty As String, Optional ByVal Terms As String() = Nothing)
+        Dim GV1 = C(F, "GridView1")
+        Dim Col = Function(Caption As String) T.Columns.Cast(Of DataGridViewColumn).Single(Function(K) K.HeaderText = Caption).Index
+        Clicked(T, R, Col("فرجه")) : Clicked(T, R, Col("فرجه"))
+        Dim Ed As Control = GV1.ActiveEditor
+        Dim List = CType(Ed.Controls(0), ComboBox)
+        If Terms IsNot Nothing Then Assert.Equal(Terms, List.Items.Cast(Of Object).Select(Function(O) CStr(O)).ToArray)
+        List.SelectedIndex = List.Items.IndexOf(Term)
+        Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(Ed, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+        Clicked(T, R, Col("مقدار")) : Clicked(T, R, Col("مقدار"))
+        T.EditingControl.Text = Qty
+        Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(T, "ProcessDialogKey", Keys.Enter)))
+    End Sub
+
     ' Clicks a cell of the grid's table as the mouse does: pressed (the events queued by the press run), then released.
     Friend Shared Sub Clicked(ByVal T As DataGridView, ByVal Row As Integer, ByVal Col As Integer)
         Dim R = T.GetCellDisplayRectangle(Col, Row, False)
@@ -35,21 +51,10 @@ Public Class InvSaleJobs6Tests
                                  Try
                                      Dim GV1 = C(F, "GridView1")
                                      Dim T = CType(C(F, "GoodGrid"), Control).Controls.OfType(Of DataGridView).First
-                                     Dim Col = Function(Caption As String) T.Columns.Cast(Of DataGridViewColumn).Single(Function(K) K.HeaderText = Caption).Index
                                      For Each G In {"1002 90*2 2", "1001 30*1 3"}
                                          Dim P = G.Split(" "c)
                                          Dim R = Enumerable.Range(0, GV1.RowCount).First(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = P(0))
-                                         Clicked(T, R, Col("فرجه"))
-                                         Clicked(T, R, Col("فرجه"))
-                                         Dim Ed As Control = GV1.ActiveEditor
-                                         Dim Terms = CType(Ed.Controls(0), ComboBox)
-                                         Assert.Equal(If(P(0) = "1002", {"60*1", "90*2"}, {"30*1"}), Terms.Items.Cast(Of Object).Select(Function(O) CStr(O)).ToArray)
-                                         Terms.SelectedIndex = Terms.Items.IndexOf(P(1))
-                                         Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(Ed, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
-                                         Clicked(T, R, Col("مقدار"))
-                                         Clicked(T, R, Col("مقدار"))
-                                         T.EditingControl.Text = P(2)
-                                         Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(T, "ProcessDialogKey", Keys.Enter)))
+                                         Line(F, T, R, P(1), P(2), If(P(0) = "1002", {"60*1", "90*2"}, {"30*1"}))
                                      Next
                                      C(F, "DetailCode1").Text = "9331" : C(F, "DetailCode2").Text = "9332"
                                      Assert.Empty(Dialogs.Answering(Sub() C(F, "TlbSaveAs").PerformClick()))

@@ -434,17 +434,10 @@ Public Class InvSaleJobsTests
                              Sub(F)
                                  Try
                                      Dim GV1 = C(F, "GridView1"), T = CType(C(F, "GoodGrid"), Control).Controls.OfType(Of DataGridView).First
-                                     Dim Col = Function(Caption As String) T.Columns.Cast(Of DataGridViewColumn).Single(Function(K) K.HeaderText = Caption).Index
                                      C(F, "txtFind").Text = "119177"
                                      Dim R = Enumerable.Range(0, GV1.RowCount).Single(Function(I) CStr(GV1.GetRowCellValue(I, "GoodCode")) = "119177")
                                      C(F, "StrDate").Text = "1405/01/05"
-                                     InvSaleJobs6Tests.Clicked(T, R, Col("فرجه")) : InvSaleJobs6Tests.Clicked(T, R, Col("فرجه"))
-                                     Dim Ed As Control = GV1.ActiveEditor
-                                     CType(Ed.Controls(0), ComboBox).SelectedIndex = 0
-                                     Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(Ed, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
-                                     InvSaleJobs6Tests.Clicked(T, R, Col("مقدار")) : InvSaleJobs6Tests.Clicked(T, R, Col("مقدار"))
-                                     T.EditingControl.Text = "4"
-                                     Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(T, "ProcessDialogKey", Keys.Enter)))
+                                     InvSaleJobs6Tests.Line(F, T, R, "45*1", "4", {"45*1"})
                                      C(F, "DetailCode1").Text = "9177" : C(F, "DetailCode2").Text = "9178"
                                      Assert.Empty(Dialogs.Answering(Sub() C(F, "TlbSaveAs").PerformClick()))
                                  Finally

@@ -69,6 +69,14 @@ Public Class MaliJobsTests
         G.FinishEditing()
     End Sub
 
+    ' A new voucher on "صدور سند" of date DocDate and text Desc, ready for its lines.
+    Private Shared Sub Begun(ByVal D As Mali.frmAccDocuments, ByVal DocDate As String, ByVal Desc As String)
+        D.TempDocNo.Text = "جديد"
+        Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
+        D.SemiDocDate.Text = DocDate : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
+        D.DocDesc.Text = Desc
+    End Sub
+
     Private Shared Function Lines(ByVal No As Integer) As String()
         Return SQLLib.SelectX("Select AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow").Rows.Cast(Of DataRow).
                Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2) & " " & Val(CStr(R(3))) & " " & Val(CStr(R(4))))).ToArray()
@@ -81,10 +89,7 @@ Public Class MaliJobsTests
             Dim D = CType(F, Mali.frmAccDocuments)
             Dim No As Integer = 0
             Try
-                D.TempDocNo.Text = "جديد"
-                Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
-                D.SemiDocDate.Text = "1405/11/25" : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
-                D.DocDesc.Text = "خريد نسيه و پرداخت"
+                Begun(D, "1405/11/25", "خريد نسيه و پرداخت")
                 Assert.Empty(Dialogs.Answering(Sub()
                                                    Typed(D.fgList, 1, 2, "11301") : Typed(D.fgList, 1, 1, "1001") : Typed(D.fgList, 1, 3, "فروش به مشتري") : Typed(D.fgList, 1, 4, "7000000")
                                                    Typed(D.fgList, 2, 2, "11101") : Typed(D.fgList, 2, 1, "1001") : Typed(D.fgList, 2, 4, "3000000")
@@ -348,10 +353,7 @@ Public Class MaliJobsTests
             Dim D = CType(F, Mali.frmAccDocuments)
             Dim No As Integer = 0
             Try
-                D.TempDocNo.Text = "جديد"
-                Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
-                D.SemiDocDate.Text = "1405/04/12" : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
-                D.DocDesc.Text = "واريز"
+                Begun(D, "1405/04/12", "واريز")
                 Assert.Empty(Dialogs.Answering(Sub()
                                                    Typed(D.fgList, 1, 2, "11101") : Typed(D.fgList, 1, 1, "1001") : Typed(D.fgList, 1, 3, "واريز به صندوق") : Typed(D.fgList, 1, 4, "500")
                                                    Typed(D.fgList, 2, 2, "61101") : Typed(D.fgList, 2, 1, "1001") : Typed(D.fgList, 2, 5, "500")
