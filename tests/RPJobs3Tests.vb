@@ -127,12 +127,7 @@ Public Class RPJobs3Tests
             Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F, "RPID_KeyDown", F.RPID, New KeyEventArgs(Keys.Return))))
             Assert.True(F.RPDsc.Enabled)
             F.RPDsc.Text = "فروش نقدي شعبه"
-            Assert.Empty(Dialogs.Answering(Of frmDescSearch)(Sub() F.cmdHelp.PerformClick(),
-                Sub(S)
-                    S.Description.Text = "فروش كالا"
-                    S.Command1.PerformClick()
-                    S.cmdOk.PerformClick()
-                End Sub))
+            Assert.Empty(RPJobsTests.Accounted(F, "فروش كالا"))
             Assert.Equal("61101", F.AstCode.Text)
             Assert.Empty(Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
             Assert.False(F.cmdSave.Enabled)

@@ -14,12 +14,7 @@ Public Class RPJobs4Tests
             F.RPID.Text = "9921"
             Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F, "RPID_KeyDown", F.RPID, New KeyEventArgs(Keys.Return))))
             F.RPDsc.Text = "پرداخت پورسانت شعب"
-            Assert.Empty(Dialogs.Answering(Of InvAcc.frmDescSearch)(Sub() F.cmdHelp.PerformClick(),
-                Sub(S)
-                    S.Description.Text = "پورسانت پرداختني"
-                    S.Command1.PerformClick()
-                    S.cmdOk.PerformClick()
-                End Sub))
+            Assert.Empty(RPJobsTests.Accounted(F, "پورسانت پرداختني"))
             Assert.Empty(Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
         End Sub)
         Assert.Equal("2 پرداخت پورسانت شعب 32201", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9921").Rows(0).ItemArray))

@@ -12,12 +12,7 @@ Public Class RPJobs6Tests
             If S.cmdIns.Text = "اضافه" Then S.cmdIns.PerformClick()
             S.RPID.Text = "9601"
             S.RPDsc.Text = "وصول فاكتور فروش"
-            Assert.Empty(Dialogs.Answering(Of InvAcc.frmDescSearch)(Sub() S.cmdHelp.PerformClick(),
-                Sub(D)
-                    D.Description.Text = "فروش كالا"
-                    D.Command1.PerformClick()
-                    D.cmdOk.PerformClick()
-                End Sub))
+            Assert.Empty(RPJobsTests.Accounted(S, "فروش كالا"))
             S.cmbBaseType.SelectedIndex = 2
             S.dtcBaseTypeNo.SelectedIndex = Enumerable.Range(0, S.dtcBaseTypeNo.Items.Count).Single(Function(I) CInt(CType(S.dtcBaseTypeNo.Items(I), DataRowView)("TypeNo")) = 12)
             S.chkDetail1.Checked = True

@@ -27,14 +27,24 @@ Public Class RPJobsTests
         Return Boxes.Concat(Errs).ToList()
     End Function
 
+    ' The help search (frmDescSearch) that Open opens: Text typed, searched and its row taken; returns what the screens said.
+    Private Shared Function Taken(ByVal Open As Action, ByVal Text As String) As List(Of String)
+        Return Dialogs.Answering(Of frmDescSearch)(Open,
+            Sub(S)
+                S.Description.Text = Text
+                S.Command1.PerformClick()
+                S.cmdOk.PerformClick()
+            End Sub)
+    End Function
+
+    ' The account of a source or use on its screen (frmSUse) taken from the help search by the account's text Desc.
+    Friend Shared Function Accounted(ByVal F As RP.frmSUse, ByVal Desc As String) As List(Of String)
+        Return Taken(Sub() F.cmdHelp.PerformClick(), Desc)
+    End Function
+
     ' F2 in the payer/payee box opens the detail search: the user types part of the name, searches and takes the row.
     Private Shared Function Searched(ByVal F As RP.frmRecPay_new, ByVal Name As String) As List(Of String)
-        Return Dialogs.Answering(Of frmDescSearch)(Sub() Members.Invoke(F, "DetailCode1_KeyDown", F.DetailCode1, New KeyEventArgs(Keys.F2)),
-                                                   Sub(S)
-                                                       S.Description.Text = Name
-                                                       S.Command1.PerformClick()
-                                                       S.cmdOk.PerformClick()
-                                                   End Sub)
+        Return Taken(Sub() Members.Invoke(F, "DetailCode1_KeyDown", F.DetailCode1, New KeyEventArgs(Keys.F2)), Name)
     End Function
 
     ' One row of the voucher: the source/use typed by its code (Tab leaves the box), the payer/payee by search, the amount, the credit days if given;
@@ -193,12 +203,7 @@ Public Class RPJobsTests
             If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
             F.RPID.Text = "9421"
             ' The account box is closed: the account comes from its help search.
-            Assert.Empty(Dialogs.Answering(Of frmDescSearch)(Sub() F.cmdHelp.PerformClick(),
-                Sub(S)
-                    S.Description.Text = "فروش كالا"
-                    S.Command1.PerformClick()
-                    S.cmdOk.PerformClick()
-                End Sub))
+            Assert.Empty(Accounted(F, "فروش كالا"))
             Assert.Equal("61101", F.AstCode.Text)
             Assert.Equal({".شرح را وارد كنيد"}, Shown(Sub() F.cmdSave.PerformClick()))
             F.RPDsc.Text = "فروش اقساطي"
