@@ -610,20 +610,23 @@ Public Class SalaryJobsTests
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_InsurBranch Where BranchCode = 9971")))
     End Sub
 
-    ' The tax table of the payroll year: two brackets typed (each row's lower limit and the tax below it follow from the row above), saved
-    ' into the government table the screen edits while no setting chooses the private one.
+    ' The tax tables of the payroll year, each from its own button: two brackets typed (each row's lower limit and the tax below it follow
+    ' from the row above) and saved, the private table's into P_TaxTable and the government table's into P_TaxTableGover.
     <Fact>
-    Public Sub TaxTableSavesTheBracketsTyped()
-        SQLLib.ExecuteX("Delete From P_TaxTableGover Where Yeeaar = 1405")
-        OnScreen("حقوق و دستمزد", "جدول ماليات", Sub(F)
-                                                   Dim G = CType(Box(F, "vsfList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
-                                                   If G.Rows = 1 Then G.Rows = 2
-                                                   TypeCell(G, 1, 4, "0")
-                                                   TypeCell(G, 1, 3, "50000000")
-                                                   TypeCell(G, 2, 4, "10")
-                                                   TypeCell(G, 2, 3, "1000000000")
-                                                   Click(F, "Command1")
-                                               End Sub)
+    Public Sub TaxTablesPrivateAndGovernmentSaveTheBracketsTyped()
+        SQLLib.ExecuteX("Delete From P_TaxTable Where Yeeaar = 1405 Delete From P_TaxTableGover Where Yeeaar = 1405")
+        For Each T In {"خصوصي", "دولتي"}
+            OnScreen("حقوق و دستمزد", "جدول مالياتي-بخش " & T, Sub(F)
+                                                                 Dim G = CType(Box(F, "vsfList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                 If G.Rows = 1 Then G.Rows = 2
+                                                                 TypeCell(G, 1, 4, "0")
+                                                                 TypeCell(G, 1, 3, If(T = "دولتي", "50000000", "40000000"))
+                                                                 TypeCell(G, 2, 4, "10")
+                                                                 TypeCell(G, 2, 3, "1000000000")
+                                                                 Click(F, "Command1")
+                                                             End Sub)
+        Next
+        Assert.Equal({"0 40000000 0 0", "40000000 1000000000 10 0"}, Lines("Select LowLimit, UpLimit, TaxPercent, TaxLow From P_TaxTable Where Yeeaar = 1405 Order By LowLimit"))
         Assert.Equal({"0 50000000 0 0", "50000000 1000000000 10 0"}, Lines("Select LowLimit, UpLimit, TaxPercent, TaxLow From P_TaxTableGover Where Yeeaar = 1405 Order By LowLimit"))
     End Sub
 

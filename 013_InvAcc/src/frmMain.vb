@@ -196,7 +196,8 @@ Public Class frmMain
 8|ساختار سازماني|Salary|Salary.frmDepTree|
 8|مقادير ثابت|Salary|Salary.frmConstantpay|
 8|جدول بيمه|Salary|Salary.FrmInsurTable|
-8|جدول ماليات|Salary|Salary.frmtaxtable|
+8|جدول مالياتي-بخش خصوصي|Salary|Salary.frmtaxtable|JMPUB.mduRS.TaxTableStatus=1
+8|جدول مالياتي-بخش دولتي|Salary|Salary.frmtaxtable|JMPUB.mduRS.TaxTableStatus=0
 8|مزايا و كسور غير مستمر|Salary|Salary.frmNCPDid|
 8|مزاياي غيرمستمر|Salary|Salary.frmNCPD|
 8|مزايا و كسور غير مستمر ماهانه|Salary|Salary.frmNCPD1|
