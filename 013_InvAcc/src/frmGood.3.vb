@@ -194,7 +194,7 @@ Partial Friend Class frmGood
 #End Region
     End Sub
 
-    Private Sub cmbCatCode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbCatCode.Leave
+    Private Sub cmbCatCode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbCatCode.Leave, cmbCatCode.SelectedIndexChanged
 
         CatCode.Text = cmbCatCode.SelectedValue
 
@@ -391,8 +391,8 @@ Partial Friend Class frmGood
             ' at this point.
             Application.DoEvents()
 
-            ' The filter uses CatCode.Text, which is set when cmbCatCode is left, not the combo's
-            ' current value. The list follows the last committed category.
+            ' The filter uses CatCode.Text, which cmbCatCode_Leave sets as a category is picked in
+            ' cmbCatCode or the combo is left.
             dtrSpec = SQLLib.SelectX(("SELECT DISTINCT Spec" & I + 1 & _
              " FROM GoodCompInfo  GC Join Good G On G.GoodCode=GC.GoodCode   WHERE NOT Spec" & I + 1 & _
              "  IS NULL AND  NOT Spec" & I + 1 & _
