@@ -113,4 +113,25 @@ Public Class InvAccJobs6Tests
     Public Sub CategoryTypePickedFromTheListIsStoredAsItsKey()
         CategorySaved("72", Sub(C) Assert.Equal("3", CStr(TestDb.Scalar("Select CatType From GoodCategory Where CatCode = 72"))), "خدمات")
     End Sub
+
+    ' Category 71, next to the first category in the list of "معرفي كالا", picked with the Down key (the screen's key preview moves on to the next box, then the list
+    ' takes the key) before a click into the name box: the good is saved in category 71 (issue 44).
+    <Fact>
+    Public Sub GoodIsSavedInTheCategoryPickedWithTheDownKey()
+        CategorySaved("71", Sub(C) Return)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = "7101"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G.cmbCatCode.Select()
+            Members.Invoke(G.cmbCatCode, "WndProc", System.Windows.Forms.Message.Create(G.cmbCatCode.Handle, &H100, New IntPtr(Keys.Down), IntPtr.Zero))
+            Assert.Equal(71, CInt(G.cmbCatCode.SelectedValue))
+            G.GoodName.Select()
+            G.GoodName.Text = "كالاي 71"
+            G._dcmCountunit_1.Text = "عدد"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("71", CStr(TestDb.Scalar("Select CatCode From Good Where GoodCode = N'7101'")))
+    End Sub
 End Class
