@@ -101,4 +101,17 @@ Public Class AssetJobs4Tests
         Assert.Equal("1 رايانه روميزي 96010001 در حال استفاده " & DateConvert.DtoN(Day) & " 12000000 " & DNo & " 1405 انبار مركزي",
                      Rows("Select bh, mc, gbbh, syqk, rzrq, zcyz, tempdocno, docyear, invname From As_zcMain Order By bh"))
     End Sub
+
+    ' With no goods category of class 4, the delivered computer's good added as an asset name on "ورود مشخصات اموال و دارایی" gives the screen's error list (no hang).
+    <Fact>
+    Public Sub DeliveredGoodWithNoAssetCategoryGivesTheScreensError()
+        Voucher("رسيد انبار", "96010001", "1", "")
+        Voucher("حواله انبار", "96010001", "1", "")
+        AssetJobsTests.Screen("اموال", "ورود مشخصات اموال و دارایی", Sub(F)
+            CType(F.GetType.GetProperty("DtpToDate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), DevExpress.XtraBars.BarEditItem).EditValue = Pub1.curDate
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "ورود اطلاعات حواله های انبار")))
+            AssetJobsTests.Press(F, "انتخاب همه")
+            Assert.Contains("گروه کالای طبقه اموال تعریف نشده است", AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "افزودن کالاهای انتخاب شده به لیست کالاها")))
+        End Sub)
+    End Sub
 End Class
