@@ -6,11 +6,12 @@ Public Class AssetImportDataTests
     ' AssetJobs4Tests' asset goods; two computers received, then two deliveries of one each on 013's delivery screen: "ورود اطلاعات حواله های انبار" over
     ' the year lists a unit of each delivery with its number and year, and the second one clicked shows its delivery on the panel; a range before them shows
     ' the screen's "nothing found". Both then selected, their goods added as asset names, the panel filled (class, purchase kind, place, custodian, receiver,
-    ' price, scrap value) and applied, and saved: two assets in use with their delivery and the values typed.
+    ' price, scrap value, a cost centre: a detail account of class type 4 entered on 013) and applied, and saved: two assets in use with their delivery and the values typed.
     <Fact>
     Public Sub DeliveriesAreListedAsAssetsToTakeIn()
         Dim Goods As New AssetJobs4Tests, Lists As New AssetJobsTests
         Ui.Run(Sub() AssetJobsTests.ClassSeeded("رايانه ها", "روش خط مستقيم (خط مستقيم)", 5, 0))
+        FreshDbJobsTests.NewClass(9404, "مراكز هزينه اموال", 4, 9404, "اداره مركزي")
         AssetJobsTests.Screen("اموال", "اطلاعات پایه", Sub(F)
             For Each K In {"1 نقدي", "4 طبقه دوم", "5 آقاي امين", "6 دستگاه"}
                 AssetJobsTests.Box(Of DevExpress.XtraEditors.ComboBoxEdit)(F, "TypeCmb").SelectedIndex = CInt(K.Split(" "c)(0))
@@ -38,7 +39,7 @@ Public Class AssetImportDataTests
             AssetJobsTests.Press(F, "انتخاب همه")
             Assert.Single(AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "افزودن کالاهای انتخاب شده به لیست کالاها")))
             AssetJobsTests.Press(F, "انتخاب همه")
-            For Each B In {"cmbZclb رايانه ها", "cmbZjfs نقدي", "cmbCfdd طبقه دوم", "cmbBgry آقاي امين"}
+            For Each B In {"cmbZclb رايانه ها", "cmbZjfs نقدي", "cmbSybm اداره مركزي", "cmbCfdd طبقه دوم", "cmbBgry آقاي امين"}
                 AssetJobsTests.Box(Of DevExpress.XtraEditors.LookUpEdit)(F, B.Split(" "c)(0)).EditValue = B.Substring(B.IndexOf(" ") + 1)
             Next
             For Each B In {"TxtPerson 1001", "txtdj 15000000", "txtValdispose 1000000"}
@@ -50,7 +51,7 @@ Public Class AssetImportDataTests
             Assert.Equal({"اطلاعات وارد شده صحیح است!", "کلیه اطلاعات منتقل شد"}, {Said.First, Said.Last})
         End Sub)
         Dim Day = TestDb.Scalar("Select RDDate From GoodRecDlvH Where RDType = 2 And RDNo = " & D(0)).ToString
-        Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي در حال استفاده طبقه دوم آقاي امين " & Day & " 15000000 15000000 1001 " & N & " 1405 1000000").ToArray,
-                     BuyConfigJobsTests.Rows("Select mc, zclb, zjfs, syqk, cfdd, bgry, rzrq, dj, zcyz, DetailCode, rdnouse, yearrdnouse, valdispose From As_zcMain Order By rdnouse").Split({" | "}, StringSplitOptions.None))
+        Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي اداره مركزي در حال استفاده طبقه دوم آقاي امين " & Day & " 15000000 15000000 1001 " & N & " 1405 1000000").ToArray,
+                     BuyConfigJobsTests.Rows("Select mc, zclb, zjfs, sybm, syqk, cfdd, bgry, rzrq, dj, zcyz, DetailCode, rdnouse, yearrdnouse, valdispose From As_zcMain Order By rdnouse").Split({" | "}, StringSplitOptions.None))
     End Sub
 End Class

@@ -130,9 +130,10 @@ Public Class AssetJobsTests
         Assert.Equal("12101 12201 81201 روش خط مستقيم (خط مستقيم) 5", Rows("Select asset, disposetotal, disposecost, zjff, nx From As_BaseZclb Where zclb = N'رايانه ها'"))
     End Sub
 
-    ' Two assets registered on the plate the screen makes for the cost centre; a repeated plate is refused.
+    ' Two assets registered on the plate the screen makes for the cost centre (a detail account of class type 4 entered on 013); a repeated plate is refused.
     <Fact>
     Public Sub AssetsAreRegisteredOnNewPlatesAndARepeatedPlateIsRefused()
+        FreshDbJobsTests.NewClass(9404, "مراكز هزينه اموال", 4, 9404, "اداري")
         Ui.Run(Sub()
                    ClassSeeded("ماشين آلات آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0)
                    SQLLib.ExecuteX("Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Select N'94019001', N'دستگاه تراش', N'عدد', 9401 Where Not Exists (Select 1 From Good Where GoodCode = N'94019001')")

@@ -75,8 +75,9 @@ Namespace Asset.BaseClass
         Public Function GetDataSetBaseZjfs() As DataSet
             Return Base("zjfs")
         End Function
+        ' Cost centres are the detail accounts of the classes of type 4.
         Public Function GetDataSetBaseSybm() As DataSet
-            Return Base("sybm")
+            Return Ds("SELECT D.DetailAccCode AS ID, D.DetailAccDesc AS sybm FROM A_DetailAccIdent D INNER JOIN A_DetailClass C ON D.DetailClass = C.ClassCode WHERE ClassType = 4 ORDER BY D.DetailAccDesc")
         End Function
         Public Function GetDataSetBaseSyqk() As DataSet
             Return Base("syqk")
