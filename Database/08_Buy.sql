@@ -50,10 +50,11 @@ BEGIN
 END
 GO
 -- A good with its group, category, detail account and feature values (GoodCompInfo), as frmGood reads them: the numbers and
--- texts it shows without a null check come as 0 or '' where the good has none (goods imported from a sheet leave them empty).
+-- texts it shows without a null check come as 0 or '' where the good has none (goods imported from a sheet leave them empty;
+-- a good without a group has no group name, which 008's three-price screen copies without a check).
 CREATE VIEW GoodV
 AS
-SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, dbo.G_fnCatName(g.CatCode) AS CatName, g.GID, gg.GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode,
+SELECT g.GoodCode, g.GoodName, g.LatinName, g.CatCode, dbo.G_fnCatName(g.CatCode) AS CatName, g.GID, ISNULL(gg.GName, N'') AS GName, g.CountUnit, g.SecondUnit, g.UnitsRatio, g.DetailCode,
     ISNULL(g.Standard, 0) AS Standard, dbo.G_fnCatClass(g.CatCode) AS catClassCode,
     gg.GCode, g.BatchFlag, ISNULL(g.BatchLife, 0) AS BatchLife, g.LatinCountUnit, g.LatinCountUnit2, g.SourceID, ISNULL(g.StandardFee, 0) AS StandardFee,
     ISNULL(g.MinStock, 0) AS MinStock, ISNULL(g.MinStock2, 0) AS MinStock2, ISNULL(g.MinStock3, 0) AS MinStock3, ISNULL(g.OrderAmount, 0) AS OrderAmount, ISNULL(g.LeadTime, 0) AS LeadTime,

@@ -102,4 +102,44 @@ Public Class FreshDbJobs2Tests
         End Sub)
         Assert.Equal("11101 1001 5000 0 | 61101 1001 0 5000", BuyConfigJobsTests.Rows("Select AstAccCode, DetailAccCode, Cast(DebtPrice As int), Cast(CredPrice As int) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow"))
     End Sub
+
+    ' No supplier group on a fresh database: 008's three-price screen lists the goods of category 11 (made on "معرفي طبقه"), among them 1102, entered on
+    ' "معرفي كالا" without a group; it is picked, priced, saved as a draft and applied.
+    <Fact>
+    Public Sub GoodWithoutAGroupIsPricedOnTheThreePriceCircular()
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, "11")
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, "محصولات")
+            Assert.True(G.StartEditing(G.Rows - 1, 9))
+            G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.EndsWith("كالا و محصول"))
+            Assert.True(G.FinishEditing())
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            G.cmbCatCode.SelectedValue = 11
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = "1102"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G._dcmCountunit_1.Text = "عدد"
+            G.GoodName.Text = "كالاي بي گروه"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+        AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
+            Dim C = CType(F, Buy.frmCircularPriceTemp)
+            C.ToolStripNew.PerformClick()
+            C.FlexGood.Row = Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Single(Function(X) CStr(C.FlexGood(X, 0)) = "1102")
+            Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            C.FlexDetail.FinishEditing()
+            For Each Col In {5, 6, 7}
+                BuyConfigJobsTests.Typed(C.FlexDetail, 1, Col, CStr(1000 * Col))
+            Next
+            Assert.Equal({".ثبت موقت انجام گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            Assert.Equal({".بخشنامه قیمت اعمال گرديد"}, AssetJobsTests.Shown(Sub() C.TlbApply.PerformClick()))
+        End Sub)
+        Assert.Equal("1102 5000 6000 7000", BuyConfigJobsTests.Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceType Where PId = (Select Max(PId) From GoodPriceTypeH)"))
+    End Sub
 End Class
