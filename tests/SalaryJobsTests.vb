@@ -63,17 +63,91 @@ Public Class SalaryJobsTests
         Return SQLLib.SelectX(Sql).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray()
     End Function
 
-    ' Two employees with orders (fix pay 100M and 60M, cost group 1) and the insurance and tax tables of 1405, as their screens store them.
+    ' The staff files, their orders, the tax and insurance tables of 1405 as TwoEmployees' screens left them ("-": not entered yet).
+    Private Shared Entered As String() = {"-", "-", "-", "-"}
+
+    ' Two employees with orders (fix pay 100M and 60M, cost group 1) and the insurance and tax tables of 1405, entered on their screens once,
+    ' and again where a test changed them since: the staff detail accounts (class 3), an order type, job and unit (code 9950) for the orders,
+    ' the staff files (9951 taking advances, chosen once his file is saved), their final orders (cost centre 0 typed without Enter, which
+    ' would look it up: no cost centre), the private tax table's two brackets (the upper one closed at 1000M: the screen drops a bracket
+    ' without upper limit) and the insurance table's defaults.
     Friend Shared Sub TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9951, 9952) Delete From P_SalaryOrderLast Where Pcode In (9951, 9952) " &
-            "Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Fish Where Pcode In (9951, 9952) " &
-            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account, Karmand, ShiftCode) Values (9951, N'علي', N'رضايي', 0, 0, 1, 1, 1, 1, N'1001', 0, 0) " &
-            "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, TaxBranch, InsurBranch, EmpType, IsAdvance, Account, Karmand, ShiftCode) Values (9952, N'مريم', N'احمدي', 0, 0, 1, 1, 1, 0, N'1002', 0, 0) " &
-            "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9951, 0, 1, 80000000, 20000000, 0, 1405, 1) " &
-            "Insert Into P_SalaryOrderLast (Pcode, CostCode, AstGroupCode, Sal1, Sal2, SalaryType, CalcYear, CalcMonth) Values (9952, 0, 1, 60000000, 0, 0, 1405, 1) " &
-            "Delete From P_InsurTable Where Yeeaar = 1405 Insert Into P_InsurTable (Yeeaar, InsurType, EmpIns, BossIns, IdelIns) Values (1405, 0, 7, 20, 3) " &
-            "Delete From P_TaxTable Where Yeeaar = 1405 Insert Into P_TaxTable (Yeeaar, LowLimit, UpLimit, TaxPercent) Values (1405, 0, 50000000, 0) " &
-            "Insert Into P_TaxTable (Yeeaar, LowLimit, UpLimit, TaxPercent) Values (1405, 50000000, NULL, 10)")
+        SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952) Delete From P_Fish Where Pcode In (9951, 9952)")
+        Dim Parts = {"P_Personel Where Pcode In (9951, 9952) Order By Pcode", "P_SalaryOrderLast Where Pcode In (9951, 9952) Order By Pcode",
+                     "P_TaxTable Where Yeeaar = 1405 Order By LowLimit", "P_InsurTable Where Yeeaar = 1405"}
+        Dim Held = Function(I As Integer) String.Join("|", Lines("Select * From " & Parts(I)))
+        For Each P In {"9951 علي رضايي", "9952 مريم احمدي"}
+            If Lines("Select 1 From A_DetailAccIdent Where DetailAccCode = " & P.Split(" "c)(0)).Length = 0 Then ZenriRiaJobs5Tests.Account(3, CInt(P.Split(" "c)(0)), P.Substring(5))
+        Next
+        For Each B In {"انواع حكم|2|استخدام", "شناسايي مشاغل|4|كارمند"}
+            If Lines("Select 1 From P_Base Where BaseType = " & B.Split("|"c)(1) & " And BaseCode = 9950").Length > 0 Then Continue For
+            OnScreen("حقوق و دستمزد", B.Split("|"c)(0), Sub(F)
+                                                            Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                            Click(F, "_Command1_3")
+                                                            TypeCell(G, G.Rows - 1, 0, "9950")
+                                                            TypeCell(G, G.Rows - 1, 1, B.Split("|"c)(2))
+                                                            Click(F, "_Command1_1")
+                                                        End Sub)
+        Next
+        If Lines("Select 1 From P_Chart Where DepCode = 9950").Length = 0 Then OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), "9950", "اداري", New List(Of String)))
+        If Held(0) <> Entered(0) Then
+            SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9951, 9952)")
+            OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
+                                                           For Each P In {"9951 علي رضايي 1001", "9952 مريم احمدي 1002", "9951"}
+                                                               Click(F, "m_new")
+                                                               Enter(F, "Pcode", P.Split(" "c)(0))
+                                                               If P = "9951" Then
+                                                                   CType(Box(F, "_IsAdvance_1"), RadioButton).Checked = True
+                                                               Else
+                                                                   Box(F, "Fname").Text = P.Split(" "c)(1)
+                                                                   Box(F, "Lname").Text = P.Split(" "c)(2)
+                                                                   Box(F, "Account").Text = P.Split(" "c)(3)
+                                                                   CType(Box(F, "EmpType"), ComboBox).SelectedIndex = 1
+                                                               End If
+                                                               Click(F, "m_Save")
+                                                           Next
+                                                       End Sub)
+        End If
+        If Held(1) <> Entered(1) Then
+            SQLLib.ExecuteX("Delete From P_SalaryOrderLast Where Pcode In (9951, 9952)")
+            OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
+                                                      For Each P In {"9951 80000000 20000000", "9952 60000000 "}
+                                                          Click(F, "m_new")
+                                                          Enter(F, "Pcode", P.Split(" "c)(0))
+                                                          CType(Box(F, "idOrderType"), ComboBox).SelectedValue = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9950"))
+                                                          CType(Box(F, "AstGroupCode"), ComboBox).SelectedIndex = 0
+                                                          CType(Box(F, "salaryType"), ComboBox).SelectedIndex = 0
+                                                          Enter(F, "JobCode", "9950")
+                                                          Enter(F, "Depcode", "9950")
+                                                          Box(F, "CostCode").Text = "0"
+                                                          Box(F, "OrderDate").Text = "1405/01/01"
+                                                          Box(F, "ActDate").Text = "1405/01/01"
+                                                          Box(F, "CalcDate").Text = "1405/01"
+                                                          Box(F, "Sal1").Text = P.Split(" "c)(1)
+                                                          Box(F, "Sal2").Text = P.Split(" "c)(2)
+                                                          Members.Invoke(Box(F, "Sal2"), "OnLeave", EventArgs.Empty)
+                                                          Click(F, "m_Save")
+                                                      Next
+                                                  End Sub)
+        End If
+        If Held(2) <> Entered(2) Then
+            SQLLib.ExecuteX("Delete From P_TaxTable Where Yeeaar = 1405")
+            OnScreen("حقوق و دستمزد", "جدول مالياتي-بخش خصوصي", Sub(F)
+                                                                   Dim G = CType(Box(F, "vsfList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                   Click(F, "cmdLoad")
+                                                                   TypeCell(G, 1, 4, "0")
+                                                                   TypeCell(G, 1, 3, "50000000")
+                                                                   TypeCell(G, 2, 4, "10")
+                                                                   TypeCell(G, 2, 3, "1000000000")
+                                                                   Click(F, "Command1")
+                                                               End Sub)
+        End If
+        If Held(3) <> Entered(3) Then
+            SQLLib.ExecuteX("Delete From P_InsurTable Where Yeeaar = 1405")
+            OnScreen("حقوق و دستمزد", "جدول بيمه", Sub(F) Click(F, "Command1"), True)
+        End If
+        Assert.Equal({"9951 1 1 1001 80000000 20000000 1405 1", "9952 0 1 1002 60000000 0 1405 1"}, Lines("Select P.Pcode, IsAdvance, EmpType, Account, Sal1, Sal2, CalcYear, CalcMonth From P_Personel P Join P_SalaryOrderLast O On O.Pcode = P.Pcode Where P.Pcode In (9951, 9952) Order By P.Pcode"))
+        Entered = Enumerable.Range(0, 4).Select(Held).ToArray
     End Sub
 
     ' A new employee is saved from the personnel file once the code is a staff detail account; a code that is not one is refused.
