@@ -59,6 +59,79 @@ Public Class BuyConfigJobs3Tests
                    End Try
                End Sub)
     End Sub
+    ' A user entered with its type (system 3) and the central warehouse on their screens, its type given read and write on the receipt screen
+    ' (operation 1) on the rights screen: the user, logged in, saves a receipt there.
+    <Fact>
+    Public Sub ScreenRightGivenToAUserTypeLetsItsUserSaveThere()
+        Dim Clean = "Delete From Z_UserAccess Where UserTypeCode = 97 Delete From Z_Usersys Where UserTypeCode = 97 Delete From I_UserTypeInvAllow Where UserTypeCode = 97" &
+                    " Delete From Z_UserType Where UserTypeCode = 97 Delete From Z_Users Where UserID = N'test97'"
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX(Clean)
+               End Sub)
+        Dim Code = ""
+        AssetJobsTests.Screen("پيكربندي", "معرفي  كاربران", Sub(F)
+            Dim G = ConfigJobsTests.Grid(F, "fgList"), R = G.Rows - 1
+            Code = G.TextMatrix(R, 1)
+            BuyConfigJobsTests.Typed(G, R, 2, "انباردار رسيد") : BuyConfigJobsTests.Typed(G, R, 3, "test97") : BuyConfigJobsTests.Typed(G, R, 4, "pw97")
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+        End Sub)
+        For Each S In {"انواع كاربران", "معرفي كاربران سيستم"}
+            AssetJobsTests.Screen("پيكربندي", S, Sub(F)
+                Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "DataSysID"), G = ConfigJobsTests.Grid(F, "fgList")
+                Sys.SelectedValue = CShort(3)
+                Members.Invoke(Sys, If(S = "انواع كاربران", "OnLeave", "OnTextChanged"), EventArgs.Empty)
+                Dim R = G.Rows - 1
+                BuyConfigJobsTests.Typed(G, R, 1, "97")
+                If S = "انواع كاربران" Then BuyConfigJobsTests.Typed(G, R, 2, "انباردار رسيد") Else BuyConfigJobsTests.Typed(G, R, 3, Code)
+                Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+            End Sub)
+        Next
+        AssetJobsTests.Screen("پيكربندي", "انبارهاي مجاز انواع كاربر", Sub(F)
+            Dim G = ConfigJobsTests.Grid(F, "vsfGoodList")
+            BuyConfigJobsTests.Typed(G, Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "97" AndAlso G.get_TextMatrix(X, 4) = "1" AndAlso G.get_TextMatrix(X, 6) = "3"), 3, "True")
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
+        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
+            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
+            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
+            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = 97)
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
+            G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 0) = "1")
+            For Each Chk In {"chkRead", "chkWrite"}
+                Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, Chk), "OnClick", EventArgs.Empty)
+            Next
+            Assert.Equal({"تغييرات ثبت شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdPost")))
+        End Sub)
+        Ui.Run(Sub()
+                   InvAcc.DevTools.CloseConnection()
+                   Pub1.SystemID = 3
+                   Pub1.objConnect.SetUserId = "test97"
+                   Pub1.objConnect.SetPass = "pw97"
+                   Dim Result As Short
+                   Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+                   Dim M As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() M.Show())
+                       Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "حسابداري انبار").Groups(0).Items.
+                                 Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "رسيد انبار")
+                       Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+                       Dim G = CType(M.MdiChildren.Single, InvAcc.frmGoodInOut)
+                       GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
+                       Assert.Empty(GoodInOutTests.Shown(Sub()
+                                                             GoodInOutTests.Typed(G, 1, 5, "1001") : GoodInOutTests.Typed(G, 1, 13, "1")
+                                                             G.cmdSave.PerformClick()
+                                                         End Sub))
+                       Assert.Equal(Code, CStr(TestDb.Scalar("Select UserCode From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & Val(G.mseRDNo.Text))))
+                   Finally
+                       M.Close()
+                       InvAcc.DevTools.CloseConnection()
+                       TestDb.LoggedIn()
+                       SQLLib.ExecuteX(Clean)
+                   End Try
+               End Sub)
+    End Sub
     ' The delivery type 201 loaded by its code (on leaving the box) with its class; its description changed and saved; a copy saved under the
     ' next code (Similar) keeps its class, and is deleted.
     <Fact>
