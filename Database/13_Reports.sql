@@ -555,8 +555,8 @@ INSERT INTO Z_ReportFieldName (fieldName, persianName, typeId, translated)
 SELECT fieldName, MIN(persianName), MIN(typeId), 1 FROM Z_ReportField F WHERE reportId IN (597001, 970007)
 AND NOT EXISTS (SELECT 1 FROM Z_ReportFieldName N WHERE N.fieldName = F.fieldName) GROUP BY fieldName
 INSERT INTO z_operation (reportId, OpCode) VALUES (970007, 9970007)
-INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (1, 9970007, N'برگه توزيع كالا')
-INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9970007, 1, 1, 1)
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 9970007, N'برگه توزيع كالا')
+INSERT INTO Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) VALUES (9970007, 3, 1, 1)
 GO
 -- (end of Buy and Sale reports)
 -- 006 distribution
