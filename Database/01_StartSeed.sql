@@ -20,7 +20,8 @@ INSERT INTO Z_UserType (SysCode, UserTypeCode, UserTypeDesc) SELECT SysCode, 1, 
 INSERT INTO Z_Usersys (SysCode, UserTypeCode, UserCode) SELECT SysCode, 1, 1 FROM Z_Systems
 GO
 -- The operations whose rights the screens read (AccessRight / MenuAccess / GetPermision), under the system each check reads
--- (the program runs as system 3; a check of system 0 reads the running one), named after the screen or action that checks it.
+-- (the program runs as system 3; a check of system 0 reads the running one), named after the screen or action that checks it;
+-- 801, 806, 820 and 880 stand with the salary rows (15_Salary.sql), the reports' operations with the reports (13_Reports.sql).
 INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES
 (3, 1, N'رسيد انبار / دريافت / بخشنامه / ارزيابي رسيد / پورسانت شعب'),
 (3, 2, N'حواله انبار / پرداخت / قيمت گذاري رسيد و حواله / صدور فاکتور'),
@@ -71,16 +72,13 @@ INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES
 (3, 720, N'محاسبه استهلاک دارایی ثابت - محاسبه از تاریخ'),
 (3, 721, N'توزیع کالا'),
 (3, 722, N'توزیع کالا - حسابداری'),
-(3, 801, N'مشخصات پرسنل'),
 (3, 802, N'محاسبه بازخريد سنوات گروهي / تطبيق  اطلاعات'),
 (3, 803, N'مقادير ثابت'),
 (3, 804, N'انفصال از خدمت'),
-(3, 806, N'احكام حقوقي / فرم شناسايي مشاغل'),
 (3, 809, N'محاسبه مساعده كاركنان'),
 (3, 810, N'كاركرد پرسنل / برگشت مساعده'),
 (3, 812, N'توليد خودكار احكام / خواندن اطلاعات كاركرد از پرونده -جديد'),
 (3, 816, N'سند مساعده / صدور سند حسابداري مساعده / گزارش ليست حقوق و مزايا / مدیریت شیفت پرسنل'),
-(3, 820, N'پيش نويس احكام'),
 (3, 822, N'تاييد احكام پيش نويس'),
 (3, 823, N'حذف احكام پيش نويس'),
 (3, 824, N'حذف احكام حقوقي اضافي'),
@@ -98,7 +96,6 @@ INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES
 (3, 862, N'مزايا و كسور غير مستمر ماهانه'),
 (3, 863, N'مزاياي غيرمستمر'),
 (3, 871, N'ساخت دیسک مالیات / ساخت ديسك بيمه / ساخت ديسك بانک / انتقال اطلاعات خرید و فروش'),
-(3, 880, N'محاسبات حقوق / جدول تسهيم اسناد'),
 (3, 882, N'سند حقوق'),
 (3, 896, N'فرم حذف اسناد حسابداري'),
 (3, 900, N'طراحي گزارش'),

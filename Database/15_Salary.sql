@@ -433,10 +433,10 @@ INSERT INTO P_InsurBranch (BranchCode, BranchDesc, InsurType, astacccode, Detail
 INSERT INTO P_TaxBranch (BranchCode, BranchDesc, TaxType, astacccode, DetailAccCode) VALUES (1, N'حوزه مركزي', 0, 0, 0)
 INSERT INTO A_DetailClass (ClassCode, ClassDesc, ClassType) VALUES (3, N'كاركنان', 3)
 GO
-INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 801, N'مشخصات پرسنل')
-INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 806, N'حكم حقوقي')
-INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 820, N'حكم پيش نويس')
-INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (8, 880, N'محاسبات حقوق')
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 801, N'مشخصات پرسنل')
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 806, N'حكم حقوقي')
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 820, N'حكم پيش نويس')
+INSERT INTO Z_OpSys (SysCode, OpCode, OpDesc) VALUES (3, 880, N'محاسبات حقوق')
 GO
 -- 015 salary vouchers
 -- Voucher lines staged by P_Doc_*_Create before P_Doc_Insert writes them (DetailAccCode2 = cost centre).
