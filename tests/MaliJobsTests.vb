@@ -70,12 +70,30 @@ Public Class MaliJobsTests
     End Sub
 
     ' A new voucher on "صدور سند" of date DocDate and text Desc, ready for its lines.
-    Private Shared Sub Begun(ByVal D As Mali.frmAccDocuments, ByVal DocDate As String, ByVal Desc As String)
+    Friend Shared Sub Begun(ByVal D As Mali.frmAccDocuments, ByVal DocDate As String, ByVal Desc As String)
         D.TempDocNo.Text = "جديد"
         Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
         D.SemiDocDate.Text = DocDate : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
         D.DocDesc.Text = Desc
     End Sub
+
+    ' A voucher typed on "صدور سند" of date DocDate and text Desc, its lines five cells by five (subsidiary account, detail, text, debit, credit; "" left
+    ' untyped) and saved; returns its number.
+    Friend Shared Function Voucher(ByVal DocDate As String, ByVal Desc As String, ByVal ParamArray Cells As String()) As Integer
+        Dim No = 0
+        FromRibbon("صدور سند", Sub(F)
+            Dim D = CType(F, Mali.frmAccDocuments)
+            Begun(D, DocDate, Desc)
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               For I = 0 To Cells.Length - 1
+                                                   If Cells(I) <> "" Then Typed(D.fgList, I \ 5 + 1, {2, 1, 3, 4, 5}(I Mod 5), Cells(I))
+                                               Next
+                                           End Sub))
+            Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+            No = CInt(D.TempDocNo.Text)
+        End Sub)
+        Return No
+    End Function
 
     Private Shared Function Lines(ByVal No As Integer) As String()
         Return SQLLib.SelectX("Select AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow").Rows.Cast(Of DataRow).

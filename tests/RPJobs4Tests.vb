@@ -47,8 +47,7 @@ Public Class RPJobs4Tests
     <Fact>
     Public Sub ReceivedChequeBeyondTheCreditDaysOfTheSettingsIsRefused()
         RPJobsTests.Seeded()
-        SQLLib.ExecuteX("Update Z_Config Set MaxCreditCheq = 8")
-        Pub1.rsConfig = New DataView(SQLLib.SelectX("Select * From Z_Config"))
+        CreditDays("8")
         RPJobsTests.FromRibbon("دريافت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 900000
@@ -60,9 +59,17 @@ Public Class RPJobs4Tests
             RPJobsTests.Row(F, 9401, "مشتري نقدي", 900000, "چك مدت دار", "10")
             Assert.Equal({"تاخیر بیش از  8مجاز نیست "}, RPJobsTests.Shown(Sub() F.cmdSave.PerformClick()))
         End Sub)
-        SQLLib.ExecuteX("Update Z_Config Set MaxCreditCheq = 0")
-        Pub1.rsConfig = New DataView(SQLLib.SelectX("Select * From Z_Config"))
+        CreditDays("0")
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From RecPay Where DevID = 2 And CheqNo = 941001")))
+    End Sub
+
+    ' The cheque's credit days saved on 014's "اطلاعات ثابت سیستمی"; the settings read again as the program's start reads them.
+    Private Shared Sub CreditDays(ByVal Days As String)
+        MainTests.FromRibbon("پيكربندي", "اطلاعات ثابت سیستمی", Sub(F)
+            AssetJobsTests.Box(Of TextBox)(F, "txtMaxCreditCheq").Text = Days
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdUpdate")))
+        End Sub)
+        Pub1.rsConfig = New DataView(SQLLib.SelectX("Select * From Z_Config"))
     End Sub
 
     ' The subsidiary ledger (from the trial balance's subsidiary tab) takes its first account from the account tree: the user opens the

@@ -4,15 +4,26 @@ Imports Xunit
 
 ' 007_RP as its ribbon tab "دريافت و پرداخت" opens it: receipts and payments with their vouchers, cheque statuses, cheque books, banks, sources and uses.
 Public Class RPJobsTests
-    ' A customer, a supplier and a bank (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
+    ' A customer, a supplier and a bank (detail accounts entered on "معرفي طبقات تفصیل"), a source of receipts and a use of payments on 11301
+    ' (entered on "معرفي منابع" / "معرفي مصارف"; the account asks for a detail account); each entered only where missing (or another test's row stands).
     Friend Shared Sub Seeded()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9412) Delete From RecPayType Where RPID In (9401, 9402) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9412, N'بانك صادرات جاري', 26) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري نقدي', 3) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9402, N'تامين كننده چكي', 3) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول مطالبات مشتري', 11301) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9402, 2, N'پرداخت به تامين كننده', 11301)")
+        For Each D In {(26, 9412, "بانك صادرات جاري"), (3, 9401, "مشتري نقدي"), (3, 9402, "تامين كننده چكي")}
+            If CInt(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = " & D.Item2 & " And DetailAccDesc = N'" & D.Item3 & "'")) > 0 Then Continue For
+            SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = " & D.Item2)
+            ZenriRiaJobs5Tests.Account(D.Item1, D.Item2, D.Item3)
+        Next
+        For Each S In {("معرفي منابع", 9401, "وصول مطالبات مشتري"), ("معرفي مصارف", 9402, "پرداخت به تامين كننده")}
+            If CInt(TestDb.Scalar("Select Count(*) From RecPayType Where RPID = " & S.Item2)) > 0 Then Continue For
+            FromRibbon(S.Item1, 0, Sub(G)
+                Dim F = CType(G, RP.frmSUse)
+                If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+                F.RPID.Text = CStr(S.Item2)
+                F.RPDsc.Text = S.Item3
+                Assert.Empty(Accounted(F, "حسابهاي دريافتني تجاري"))
+                Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
+            End Sub)
+        Next
     End Sub
 
     ' Runs an action answering its message boxes and the error list (Errdlg); returns their texts.
