@@ -26,6 +26,36 @@ Public Class RPJobsTests
         Next
     End Sub
 
+    ' Subsidiary account Code (Desc) under total account Total, added with a right-click on its node of "نمودار درختي حسابها"; Asked ticks the
+    ' detail levels (1 to 3) it asks for.
+    Friend Shared Sub Subsidiary(ByVal Total As Integer, ByVal Code As Integer, ByVal Desc As String, ByVal ParamArray Asked As Integer())
+        MainTests.FromRibbon("فروش", "نمودار درختي حسابها", Sub(F)
+            Dim T = CType(F, Sale.frmAccTree)
+            Dim N = T.TreeView1.Nodes.Find("T" & Total, True)(0)
+            N.EnsureVisible()
+            Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() T.mInsertAst.PerformClick(), Sub(D)
+                                                                                                  D.txtAstAccCode.Text = CStr(Code) : D.txtAstAccDesc.Text = Desc
+                                                                                                  D.chkDetailCode.Checked = Asked.Contains(1)
+                                                                                                  D.chkDetailCode2.Checked = Asked.Contains(2)
+                                                                                                  D.chkDetailCode3.Checked = Asked.Contains(3)
+                                                                                                  D.cmdSave.PerformClick()
+                                                                                                  If D.Visible Then D.Close()
+                                                                                              End Sub))
+        End Sub)
+    End Sub
+
+    ' The warehouses' class (1) ticked for the subsidiary accounts Accs on 014's "طبقات تفصيل مجاز حسابهاي معين" (as FreshDbJobs2Tests.WarehousesAllowed).
+    Friend Shared Sub Allowed(ByVal ParamArray Accs As String())
+        AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز حسابهاي معين", Sub(F)
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "vsfGoodList")
+            For Each Acc In Accs
+                BuyConfigJobsTests.Typed(G, Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = Acc AndAlso G.get_TextMatrix(X, 3) = "1"), 5, "True")
+            Next
+            Assert.Equal({"عمليات ثبت به درستي انجام شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
+    End Sub
+
     ' Runs an action answering its message boxes and the error list (Errdlg); returns their texts.
     Friend Shared Function Shown(ByVal Act As Action) As List(Of String)
         Dim Errs As New List(Of String)
@@ -169,8 +199,8 @@ Public Class RPJobsTests
     <Fact>
     Public Sub ChequeBookOfABankIsSavedFromItsListAndACountOfZeroIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'بانك ملت شعبه مركزي', 26)")
+        SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
+        ZenriRiaJobs5Tests.Account(26, 9411, "بانك ملت شعبه مركزي")
         FromRibbon("تعريف دسته چك", 0, Sub(G)
             Dim F = CType(G, RP.frmCheqDefMain)
             Dim N = F.fgList.Rows
@@ -340,11 +370,16 @@ Public Class RPJobsTests
     <Fact>
     Public Sub VoucherEnteredByHandWithAStandardArticleIsSavedBalancedAndAnUnbalancedOneIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (11191, 11192) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11191, N'تنخواه گردان آزمون', 111, 1, 0, 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11192, N'صندوق شعبه آزمون', 111, 1, 0, 1) " &
-                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11191, 11192) " &
-                        "Delete From A_ArticleIdent Where ArticleCode = 9441 Insert Into A_ArticleIdent (ArticleCode, ArticleDesc) Values (9441, N'شارژ تنخواه گردان')")
+        ' Two cash accounts asking for a second detail, the warehouses' class allowed for them, and the standard article, on their screens.
+        Subsidiary(111, 11191, "تنخواه گردان آزمون", 2)
+        Subsidiary(111, 11192, "صندوق شعبه آزمون", 2)
+        Allowed("11191", "11192")
+        MaliJobsTests.FromRibbon("معرفي آرتيكل سند", Sub(F)
+            Dim A = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "dgArticle")
+            Members.Invoke(A, "OnKeyDown", New KeyEventArgs(Keys.Down)) ' Down on the list starts a new row
+            BuyConfigJobsTests.Typed(A, A.Rows - 1, 0, "شارژ تنخواه گردان")
+            Assert.Empty(Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+        End Sub)
         Dim No = 0
         FromMali(Sub(F)
             F.TempDocNo.Text = "جديد"
@@ -442,6 +477,7 @@ Public Class RPJobsTests
     <Fact>
     Public Sub OverdueInvoiceIsListedAndPutInATypeGroup()
         Ui.Run(AddressOf TestDb.LoggedIn)
+        ' SQL: an invoice dated 1405/02/01 with 10 credit days; 011's sales manager, the screen that issues sale invoices, dates them today without credit days.
         SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 " &
                         "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0)")
         ZenriRiaJobs6Tests.TypeGroup(9461, "پيگيري حقوقي")
@@ -463,7 +499,8 @@ Public Class RPJobsTests
     Public Sub PrintedChequeIsListedByItsPayeeAndItsStateIsSet()
         Dim States As New List(Of String), Payee = "شركت آزمون چاپ " & Environment.TickCount
         Seeded()
-        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9471 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9471, N'" & Payee & "', 3)")
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9471")
+        ZenriRiaJobs5Tests.Account(3, 9471, Payee)
         FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.StrCheqDate.Text = "1405/10/20"
@@ -541,9 +578,14 @@ Public Class RPJobsTests
     <Fact>
     Public Sub SubsidiaryLedgerFromTheTrialBalanceListsTheReceiptsLine()
         Seeded()
-        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9481 Delete From A_AstAccIdent Where AstAccCode = 61181 " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) Values (61181, N'درآمد خدمات آزمون', 611, 0) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9481, 1, N'درآمد خدمات', 61181)")
+        Subsidiary(611, 61181, "درآمد خدمات آزمون", 1)
+        FromRibbon("معرفي منابع", 0, Sub(G)
+            Dim S = CType(G, RP.frmSUse)
+            If S.cmdIns.Text = "اضافه" Then S.cmdIns.PerformClick()
+            S.RPID.Text = "9481" : S.RPDsc.Text = "درآمد خدمات"
+            Assert.Empty(Accounted(S, "درآمد خدمات آزمون"))
+            Assert.Empty(Shown(Sub() S.cmdSave.PerformClick()))
+        End Sub)
         FromRibbon("دريافت نقدي", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 440000
