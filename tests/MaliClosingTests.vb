@@ -93,7 +93,12 @@ Public Class MaliClosingTests
     <Fact>
     Public Sub ClosingAndOpeningVouchersCarryTheBalancesIntoTheNextYear()
         Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406' Insert Into A_FinancYearInf (FinancYear, StartDate, EndDate, FinancRow) Values (N'1406', 20455, 20819, 1406)")
+                   SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406'")
+                   MaliJobsTests.FromRibbon("تعريف سال مالي", Sub(F)
+                       Dim Y = CType(F, Mali.frmAccFinYear)
+                       Y.dcmFinancYear.Text = "1406" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+                       Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() Y.cmdSave.PerformClick()))
+                   End Sub)
                    Dim Cash = CDec(TestDb.Scalar("Select Sum(DebtPrice - CredPrice) From A_AccDocItems Where FinancYear = N'1405' And AstAccCode = 11101"))
                    Try
                        SavedFromRibbon(Of Mali.frmAccCloseDoc)("سند اختتاميه و افتتاحيه", Function(F) F.cmdSave, Sub(C, Texts)

@@ -67,11 +67,11 @@ Public Class RPJobs2Tests
     <Fact>
     Public Sub VoucherLinesAccountLabelsOpenTheirBalances()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_AccDocItems Where AstAccCode In (11193, 11194) Delete From A_AstAccIdent Where AstAccCode In (11193, 11194) Delete From A_DetailAccIdent Where DetailAccCode = 9702 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9702, N'شعبه آزمون مانده', 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11193, N'تنخواه مانده آزمون', 111, 1, 0, 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11194, N'صندوق مانده آزمون', 111, 1, 0, 1) " &
-                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11193, 11194)")
+        SQLLib.ExecuteX("Delete From A_AccDocItems Where AstAccCode In (11193, 11194) Delete From A_AstAccIdent Where AstAccCode In (11193, 11194) Delete From A_DetailAccIdent Where DetailAccCode = 9702")
+        ZenriRiaJobs5Tests.Account(1, 9702, "شعبه آزمون مانده")
+        RPJobsTests.Subsidiary(111, 11193, "تنخواه مانده آزمون", 2)
+        RPJobsTests.Subsidiary(111, 11194, "صندوق مانده آزمون", 2)
+        RPJobsTests.Allowed("11193", "11194")
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
@@ -112,10 +112,10 @@ Public Class RPJobs2Tests
     <Fact>
     Public Sub VoucherTakenIntoDraftsAndTurnedIntoANewVoucher()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode & " Delete From A_AstAccIdent Where AstAccCode In (11195, 11196) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11195, N'تنخواه پيش نويس آزمون', 111, 1, 0, 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11196, N'صندوق پيش نويس آزمون', 111, 1, 0, 1) " &
-                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11195, 11196)")
+        SQLLib.ExecuteX("Delete From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode & " Delete From A_AstAccIdent Where AstAccCode In (11195, 11196)")
+        RPJobsTests.Subsidiary(111, 11195, "تنخواه پيش نويس آزمون", 2)
+        RPJobsTests.Subsidiary(111, 11196, "صندوق پيش نويس آزمون", 2)
+        RPJobsTests.Allowed("11195", "11196")
         Dim No = 0, Listed = "", NewNo = 0
         Ui.Run(Sub()
                    Dim M As New frmMain
