@@ -5,29 +5,14 @@ Imports Xunit
 Public Class MaliClosingTests
     Public Sub New()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 31101")) = 0 Then
-            ' The retained earnings' total account 311 and its subsidiary 31101, added under the first subgroup on "فرم معرفي حسابها".
-            MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
-                Dim D = CType(F, Sale.frmAccDefinition)
-                Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
-                Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
-                                                                                                      T.txtTotalAccCode.Text = "311" : T.txtTotalAccDesc.Text = "سود و زيان انباشته"
-                                                                                                      T.AccNature(1).Checked = True
-                                                                                                      T.cmdSave.PerformClick()
-                                                                                                  End Sub))
-                D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = "311"), 0)
-                Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
-                                                                                                    A.txtAstAccCode.Text = "31101" : A.txtAstAccDesc.Text = "سود و زيان انباشته"
-                                                                                                    A.cmdSave.PerformClick()
-                                                                                                End Sub))
-            End Sub)
-        End If
+        ' The retained earnings' accounts 311/31101, added on "فرم معرفي حسابها".
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 31101")) = 0 Then MaliJobsTests.Accounts("311", "31101", "سود و زيان انباشته")
         ' No screen writes z_config.CloseAst (014's settings have no box for it).
         Ui.Run(Sub() SQLLib.ExecuteX("Update Z_Config Set CloseAst = 31101"))
         ' The cash sale, typed once on "صدور سند" (its accounts ask for a detail: the warehouses' class allowed on 014 first).
         If CInt(TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And DocDesc = N'فروش نقدي'")) = 0 Then
             FreshDbJobs2Tests.WarehousesAllowed()
-            MaliJobsTests.Voucher("1405/11/05", "فروش نقدي", "11101", "1001", "فروش", "3000000", "", "61101", "1001", "فروش", "", "3000000")
+            MaliJobsTests.Voucher("1405/11/05", "فروش نقدي", {"11101", "1001", "فروش", "3000000", "", "61101", "1001", "فروش", "", "3000000"})
         End If
     End Sub
 

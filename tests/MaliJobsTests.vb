@@ -4,11 +4,9 @@ Imports Xunit
 ' 012_Mali's jobs from the ribbon's "مالي" tab as a user takes them: the voucher typed by hand, the fiscal year, the legal books, the detail code, the drill-downs.
 Public Class MaliJobsTests
     Public Sub New()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   ' The subsidiary accounts take the detail class "انبارها" (as 014's frmAstIdentDetailAllow allows it).
-                   SQLLib.ExecuteX("Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11101, 11301, 61101)")
-               End Sub)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ' The subsidiary accounts take the detail class "انبارها", ticked once on 014's list.
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstDetAllow Where ClassCode = 1 And AllowFlag = 1 And AstAccCode In (11101, 11301, 61101)")) < 3 Then RPJobsTests.Allowed("11101", "11301", "61101")
     End Sub
 
     ' Clicks the tab's button of that caption (the last of that name) and hands the screen it opened to Check.
@@ -78,8 +76,8 @@ Public Class MaliJobsTests
     End Sub
 
     ' A voucher typed on "صدور سند" of date DocDate and text Desc, its lines five cells by five (subsidiary account, detail, text, debit, credit; "" left
-    ' untyped) and saved; returns its number.
-    Friend Shared Function Voucher(ByVal DocDate As String, ByVal Desc As String, ByVal ParamArray Cells As String()) As Integer
+    ' untyped), saved and given the status of that index if Status is given; returns its number.
+    Friend Shared Function Voucher(ByVal DocDate As String, ByVal Desc As String, ByVal Cells As String(), Optional ByVal Status As Integer = -1) As Integer
         Dim No = 0
         FromRibbon("صدور سند", Sub(F)
             Dim D = CType(F, Mali.frmAccDocuments)
@@ -90,10 +88,29 @@ Public Class MaliJobsTests
                                                Next
                                            End Sub))
             Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+            If Status >= 0 Then Assert.Empty(Yes(Sub() D.cmbDocStatus.SelectedIndex = Status))
             No = CInt(D.TempDocNo.Text)
         End Sub)
         Return No
     End Function
+
+    ' Total account Total and its subsidiary Ast, both named Desc, added under the first subgroup on "فرم معرفي حسابها" (the total's nature: credit).
+    Friend Shared Sub Accounts(ByVal Total As String, ByVal Ast As String, ByVal Desc As String)
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
+            Dim D = CType(F, Sale.frmAccDefinition)
+            Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                  T.txtTotalAccCode.Text = Total : T.txtTotalAccDesc.Text = Desc
+                                                                                                  T.AccNature(1).Checked = True
+                                                                                                  T.cmdSave.PerformClick()
+                                                                                              End Sub))
+            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = Total), 0)
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                A.txtAstAccCode.Text = Ast : A.txtAstAccDesc.Text = Desc
+                                                                                                A.cmdSave.PerformClick()
+                                                                                            End Sub))
+        End Sub)
+    End Sub
 
     Private Shared Function Lines(ByVal No As Integer) As String()
         Return SQLLib.SelectX("Select AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow").Rows.Cast(Of DataRow).
@@ -269,15 +286,13 @@ Public Class MaliJobsTests
     ' renumbers it to 7702 with its voucher line; the ribbon's code change refuses a code that does not exist and brings it back to 7701.
     <Fact>
     Public Sub DetailApprovedAndItsCodeChanged()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702) Exec A_spDeleteDoc N'1405', 9951 " &
-                   "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (7701, N'انبار فرعي', 1) " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9951, N'انتقال', 20140, N'1405/02/20', 20, 1) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 7701, N'انتقال', 100, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 1001, N'انتقال', 0, 100)"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+        ZenriRiaJobs5Tests.Account(1, 7701, "انبار فرعي")
+        Dim DNo = Voucher("1405/02/20", "انتقال", {"11101", "7701", "انتقال", "100", "", "11101", "1001", "انتقال", "", "100"})
         Dim Codes = Function() As String
                         Dim R As String = Nothing
                         Ui.Run(Sub() R = CStr(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7701") & " " & TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7702") & " " &
-                                              TestDb.Scalar("Select Sum(DetailAccCode) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9951")))
+                                              TestDb.Scalar("Select Sum(DetailAccCode) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & DNo)))
                         Return R
                     End Function
         Try
@@ -315,7 +330,7 @@ Public Class MaliJobsTests
             End Sub)
             Assert.Equal("1 0 8702", Codes())
         Finally
-            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9951 Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & DNo & " Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
         End Try
     End Sub
     ' The rows of a grid, its cells of the given columns joined by spaces.
@@ -453,8 +468,7 @@ Public Class MaliJobsTests
     <Fact>
     Public Sub AccumulatedProfitAndLossVoucherCarriesTheBalance()
         TwoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 399, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 399) " &
-                                     "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 39901, N'سود و زيان انباشته', 399 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 39901)"))
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 39901")) = 0 Then Accounts("399", "39901", "سود و زيان انباشته")
         Dim No As Integer = 0
         Try
             FromRibbon("سند سود و زيان انباشته", Sub(F)
