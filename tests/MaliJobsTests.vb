@@ -240,19 +240,26 @@ Public Class MaliJobsTests
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
-    ' Two balanced vouchers of 1405/02/10-11 of our own numbers (sales on credit to 1001, then cash received), posted to the books under the same numbers.
+    ' Two balanced vouchers of 1405/02/10-11 typed on "صدور سند" (sales on credit to 1001, then cash received), confirmed and posted to the books; their numbers.
+    Private Shared Nos As Integer() = {}
     Private Shared Sub TwoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942 " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, 9941, N'فروش نسيه', 20130, N'1405/02/10', 20, 1) " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9942, 9942, N'وصول', 20131, N'1405/02/11', 20, 1) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 11301, 1001, N'فروش', 12000000, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 61101, 1001, N'فروش', 0, 12000000) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11101, 1001, N'وصول', 5000000, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11301, 1001, N'وصول', 0, 5000000)"))
+        Nos = {Voucher("1405/02/10", "فروش نسيه", {"11301", "1001", "فروش", "12000000", "", "61101", "1001", "فروش", "", "12000000"}, 2),
+               Voucher("1405/02/11", "وصول", {"11101", "1001", "وصول", "5000000", "", "11301", "1001", "وصول", "", "5000000"}, 2)}
+        FromRibbon("ثبت در دفاتر قانوني", Sub(F)
+            Dim T = CType(F, Mali.frmTotalDoc)
+            T.End_Date.Text = "1405/02/11"
+            Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
+            Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
+        End Sub)
     End Sub
 
+    ' The permanent number (in the books) of voucher No.
+    Private Shared Function Al(ByVal No As Integer) As Integer
+        Return CInt(TestDb.Scalar("Select AlDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No))
+    End Function
+
     Private Shared Sub NoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942"))
+        Ui.Run(Sub() SQLLib.ExecuteX(String.Concat(Nos.Select(Function(N) "Exec A_spDeleteDoc N'1405', " & N & " "))))
     End Sub
 
     ' The journal of 1405/02/10-11 lists the four lines voucher by voucher with their sums (a start after the end is refused); the voucher button opens the focused line's voucher.
@@ -266,14 +273,14 @@ Public Class MaliJobsTests
                 Assert.Equal({"تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد"}, Yes(Sub() Key(J.EDocDate, Keys.Return)))
                 J.SDocDate.Text = "/02/10" : J.EDocDate.Text = "/02/11"
                 Assert.Empty(Yes(Sub() Key(J.EDocDate, Keys.Return)))
-                Assert.Equal({"9941 11301 12000000 0", "9941 61101 0 12000000", "9942 11101 5000000 0", "9942 11301 0 5000000"},
+                Assert.Equal({Nos(0) & " 11301 12000000 0", Nos(0) & " 61101 0 12000000", Nos(1) & " 11101 5000000 0", Nos(1) & " 11301 0 5000000"},
                              J.adcIntDailySource.Cast(Of Object).Select(Function(R) CStr(R("DocNo") & " " & R("AccCode") & " " & Val(CStr(R("DebtPrice"))) & " " & Val(CStr(R("CredPrice"))))).ToArray())
                 Assert.Equal({17000000.0, 17000000.0}, {Val(J.SumDebt.Text.Replace(",", "")), Val(J.SumCred.Text.Replace(",", ""))})
                 J.adcIntDailySource.Position = 2
                 Yes(Sub() J.cmdShowDoc.PerformClick())
                 Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmDocumentRecodring")
                 Try
-                    Assert.Equal("9942", V.Controls.Find("TempDocNo", True).Single.Text)
+                    Assert.Equal(CStr(Nos(1)), V.Controls.Find("TempDocNo", True).Single.Text)
                 Finally
                     V.Close()
                 End Try
@@ -373,7 +380,7 @@ Public Class MaliJobsTests
                         End If
                     End Sub)
                 Assert.Empty(Texts)
-                Assert.Equal({"1001 17000000 17000000", "11101 5000000 0", "11301 12000000 5000000", "61101 0 12000000", "9941 12000000 0", "9942 0 5000000"}, Seen.ToArray())
+                Assert.Equal({"1001 17000000 17000000", "11101 5000000 0", "11301 12000000 5000000", "61101 0 12000000", Al(Nos(0)) & " 12000000 0", Al(Nos(1)) & " 0 5000000"}, Seen.ToArray())
             End Sub)
         Finally
             NoVouchers()
