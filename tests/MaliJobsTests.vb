@@ -186,15 +186,8 @@ Public Class MaliJobsTests
     ' and the next total number; taking the books back sets both to 0 again (an empty number is refused first).
     <Fact>
     Public Sub LegalBooksPostedAndTakenBack()
-        Ui.Run(Sub()
-                   Dim Sql = "Exec A_spDeleteDoc N'1405', 9931 Exec A_spDeleteDoc N'1405', 9932 Exec A_spDeleteDoc N'1405', 9933 "
-                   For Each D In {(9931, 20094, "1405/01/05", 2), (9932, 20095, "1405/01/06", 2), (9933, 20096, "1405/01/07", 0)}
-                       Sql &= "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, DocStatus, SystemCode, UserCode) Values (N'1405', " & D.Item1 & ", N'سند " & D.Item1 & "', " & D.Item2 & ", N'" & D.Item3 & "', " & D.Item4 & ", 20, 1) " &
-                              "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', " & D.Item1 & ", 11101, 1001, N'نقد', 1000000, 0) " &
-                              "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', " & D.Item1 & ", 61101, 1001, N'نقد', 0, 1000000) "
-                   Next
-                   SQLLib.ExecuteX(Sql)
-               End Sub)
+        ' Two confirmed vouchers and an unconfirmed one, typed on "صدور سند".
+        Dim L = {("1405/01/05", 2), ("1405/01/06", 2), ("1405/01/07", -1)}.Select(Function(D) Voucher(D.Item1, "سند نقد", {"11101", "1001", "نقد", "1000000", "", "61101", "1001", "نقد", "", "1000000"}, D.Item2)).ToArray
         Dim Al As Integer, Tot As Integer
         Try
             FromRibbon("ثبت در دفاتر قانوني", Sub(F)
@@ -206,7 +199,7 @@ Public Class MaliJobsTests
                 Assert.Equal({".برخي اسناد در اين محدوده تاييد نشده‌اند"}, Yes(Sub() T.cmdLoad.PerformClick()))
                 T.End_Date.Text = "1405/01/06"
                 Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
-                Assert.Equal({(Al + 1) & " 9931 1405/01/05", (Al + 2) & " 9932 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
+                Assert.Equal({(Al + 1) & " " & L(0) & " 1405/01/05", (Al + 2) & " " & L(1) & " 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
                 Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
                 ' The total voucher's items: each general account's debit and credit (lines typed by hand carry only their subsidiary account).
                 T.cmdshowtot.PerformClick()
@@ -219,7 +212,7 @@ Public Class MaliJobsTests
                     I.Close()
                 End Try
             End Sub)
-            Assert.Equal({"9931 " & (Al + 1) & " " & Tot, "9932 " & (Al + 2) & " " & Tot, "9933 0 0"}, Numbers())
+            Assert.Equal({L(0) & " " & (Al + 1) & " " & Tot, L(1) & " " & (Al + 2) & " " & Tot, L(2) & " 0 0"}, Numbers(L))
             FromRibbon("برگشت دفاتر قانوني", Sub(F)
                 Dim B = CType(F, Mali.frmTotalDocBack)
                 Assert.Equal({Tot.ToString, Tot.ToString}, {B.FromNo.Text, B.ToNo.Text})
@@ -228,15 +221,15 @@ Public Class MaliJobsTests
                 B.ToNo.Text = Tot.ToString
                 Assert.Contains(".برگشت دفاتر با موفقيت انجام شد", Yes(Sub() B.cmdBack.PerformClick()))
             End Sub)
-            Assert.Equal({"9931 0 0", "9932 0 0", "9933 0 0"}, Numbers())
+            Assert.Equal({L(0) & " 0 0", L(1) & " 0 0", L(2) & " 0 0"}, Numbers(L))
         Finally
-            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9931 Exec A_spDeleteDoc N'1405', 9932 Exec A_spDeleteDoc N'1405', 9933"))
+            Ui.Run(Sub() SQLLib.ExecuteX(String.Concat(L.Select(Function(N) "Exec A_spDeleteDoc N'1405', " & N & " "))))
         End Try
     End Sub
 
-    Private Shared Function Numbers() As String()
+    Private Shared Function Numbers(ByVal L As Integer()) As String()
         Dim N As String() = Nothing
-        Ui.Run(Sub() N = SQLLib.SelectX("Select TempDocNo, AlDocNo, TotalDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo Between 9931 And 9933 Order By TempDocNo").Rows.Cast(Of DataRow).
+        Ui.Run(Sub() N = SQLLib.SelectX("Select TempDocNo, AlDocNo, TotalDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (" & String.Join(", ", L) & ") Order By TempDocNo").Rows.Cast(Of DataRow).
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
