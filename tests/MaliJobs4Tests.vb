@@ -14,6 +14,7 @@ Public Class MaliJobs4Tests
     End Function
 
     ' A balanced voucher of 1405/04/10, sale on credit to detail 1001 on cost centre 1001, as 007's voucher screen saves it.
+    ' SQL: 012's voucher screen has no cost-centre column, and 007's dates a voucher today whatever its date box says (nothing calls its SemiDocDate_Valid).
     Private Shared Sub Voucher(ByVal Keep As Boolean)
         Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9981 " & If(Not Keep, "",
                    "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9981, 9981, N'فروش نسيه', " & DateConvert.DtoN("1405/04/10") & ", N'1405/04/10', 20, 1) " &
@@ -93,16 +94,15 @@ Public Class MaliJobs4Tests
         End Sub)
     End Sub
 
-    ' 008's three-way prices: once a draft of good 9801 is approved, its row shows the circular in force (number, dates, three prices) under the history's captions.
+    ' 008's three-way prices: once a draft of good Z9401 (entered with its group on معرفي كالا, ZenriRiaJobs5Tests.Goods) is approved, its row shows the
+    ' circular in force (number, dates, three prices) under the history's captions.
     <Fact>
     Public Sub PriceHistoryShowsTheApprovedCircular()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9801' Delete From GoodGroup Where GID = 98" &
-                                     " Insert Into GoodGroup (GID, GCode, GName, Capacity) Values (98, N'98', N'تامين كننده تاريخچه', 1)" &
-                                     " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode, GID) Values (N'9801', N'كالاي تاريخچه', N'عدد', 1, 98)"))
+        ZenriRiaJobs5Tests.Goods()
         AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
             Dim C = CType(F, Buy.frmCircularPriceTemp)
             C.ToolStripNew.PerformClick()
-            C.FlexGood.Row = Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Single(Function(X) CStr(C.FlexGood(X, 0)) = "9801")
+            C.FlexGood.Row = Enumerable.Range(C.FlexGood.FixedRows, C.FlexGood.Rows - C.FlexGood.FixedRows).Single(Function(X) CStr(C.FlexGood(X, 0)) = "Z9401")
             Members.Invoke(C.FlexGood, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             C.FlexDetail.FinishEditing()
             For Each Col In {5, 6, 7}
