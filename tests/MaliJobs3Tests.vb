@@ -14,10 +14,13 @@ Public Class MaliJobs3Tests
     ' issued on 013's "صدور اسناد انبار"; the receipt's voucher opens on 012's "صدور سند" and from the journal's "مشاهده سند" (007) with its two lines.
     <Fact>
     Public Sub WarehouseVoucherOpensOnTheVoucherScreens()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Update GoodCategory Set AstCode = 11101, DivAstCode = 11301 Where CatCode = 1")
-               End Sub)
+        ' Category 1's stock and counter accounts typed on "معرفي طبقه".
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "1")
+            BuyConfigJobsTests.Typed(G, R, 3, "11101") : BuyConfigJobsTests.Typed(G, R, 4, "11301")
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
         For Each Doc In {New String() {"رسيد انبار", "10", "5"}, New String() {"حواله انبار", "4", "2"}}
             MainTests.FromRibbon("حسابداري انبار", Doc(0), Sub(F)
                 Dim G = CType(F, frmGoodInOut)
@@ -29,7 +32,7 @@ Public Class MaliJobs3Tests
                                                   End Sub))
             End Sub)
         Next
-        ' The purchase prices, as the purchase cost evaluation enters them.
+        ' SQL: the purchase prices, as the purchase cost evaluation enters them (the receipt screen hides its price column outside project receipts).
         Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = Case GoodCode When N'1001' Then 100 Else 40 End, Price = Amount * Case GoodCode When N'1001' Then 100 Else 40 End Where RDType = 1"))
         PricingTests.FromRibbon(Of frmCalculatePricing)("قيمت گذاري رسيد و حواله",
                    Sub(D)
