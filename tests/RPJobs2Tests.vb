@@ -181,11 +181,12 @@ Public Class RPJobs2Tests
     <Fact>
     Public Sub ClearingDiskOfAReceivedChequeIsWrittenForTheDutyBank()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From RecPay Where CheqNo = 970301 Delete From R_BankAccount Where DetailAccCode = 9703 Delete From A_DetailAccIdent Where DetailAccCode = 9703 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9703, N'بانك تجارت جاري شركت', 26) " &
-                        "Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9703, N'0123456789', N'123456') " &
-                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate, BankName, Account, RPPerson, StatusDate, StrStatusDate, lastStatus) " &
-                        "Values (N'1405', 1, 9703, 1, 20100, N'1405/01/11', 2500000, 970301, N'1405/10/15', N'بانك ملي', N'9988', N'مشتري نقدي', 20100, N'1405/01/11', 1)")
+        SQLLib.ExecuteX("Delete From RecPay Where CheqNo = 970301 Delete From R_BankAccount Where DetailAccCode = 9703 Delete From A_DetailAccIdent Where DetailAccCode = 9703")
+        ZenriRiaJobs5Tests.Account(26, 9703, "بانك تجارت جاري شركت")
+        ' SQL: the bank's account and branch code (R_BankAccount), which no screen of the suite writes.
+        SQLLib.ExecuteX("Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9703, N'0123456789', N'123456')")
+        RPJobsTests.Seeded()
+        RPJobsTests.ChequeReceived("970301", 2500000, "بانك ملي", "9988", "1405/01/11", "1405/10/15")
         Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i19-clear.dat")
         IO.File.Delete(Path)
         FromRibbon("ساخت دیسک کلر", Sub(F)

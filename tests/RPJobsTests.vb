@@ -148,8 +148,8 @@ Public Class RPJobsTests
         End Sub)
     End Sub
 
-    ' A received cheque of the customer on a bank with its account number, entered from the ribbon's receipt screen (on the day given, or today); returns its receipt number.
-    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal, Optional ByVal Bank As String = "بانك ملت", Optional ByVal Account As String = "100200", Optional ByVal Day As String = "") As Integer
+    ' A received cheque of the customer on a bank with its account number, entered from the ribbon's receipt screen (on the day given, or today; due on Due); returns its receipt number.
+    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal, Optional ByVal Bank As String = "بانك ملت", Optional ByVal Account As String = "100200", Optional ByVal Day As String = "", Optional ByVal Due As String = "1405/12/10") As Integer
         Dim No = 0
         FromRibbon("دريافت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
@@ -159,7 +159,7 @@ Public Class RPJobsTests
             F.BankName.SelectedValue = Bank
             F.Account.Text = Account
             F.SerialNo.Text = "99887766" & CheqNo.PadLeft(8, "0"c)
-            F.StrCheqDate.Text = "1405/12/10"
+            F.StrCheqDate.Text = Due
             F.Branch.SelectedIndex = 0
             Row(F, 9401, "مشتري نقدي", Price, "چك مشتري")
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
