@@ -13,13 +13,27 @@ Public Class MaliJobs4Tests
         Return Enumerable.Range(0, G.Rows).Select(Function(R) String.Join(" ", Enumerable.Range(0, G.Cols).Select(Function(C) G.TextMatrix(R, C)))).ToArray()
     End Function
 
-    ' A balanced voucher of 1405/04/10, sale on credit to detail 1001 on cost centre 1001, as 007's voucher screen saves it.
-    ' SQL: 012's voucher screen has no cost-centre column, and 007's dates a voucher today whatever its date box says (nothing calls its SemiDocDate_Valid).
+    ' A balanced voucher of 1405/04/10, sale on credit to detail 1001 on cost centre 1001 (and third detail 1001, which the screen asks these accounts for),
+    ' typed on 007's "صدور سند" (the warehouses' class allowed for its accounts on 014 first); No is its number.
+    Private Shared No As Integer
     Private Shared Sub Voucher(ByVal Keep As Boolean)
-        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9981 " & If(Not Keep, "",
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9981, 9981, N'فروش نسيه', " & DateConvert.DtoN("1405/04/10") & ", N'1405/04/10', 20, 1) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9981, 11301, 1001, 1001, N'فروش', 6000, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9981, 61101, 1001, 1001, N'فروش', 0, 6000)")))
+        If Not Keep Then
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No))
+            Return
+        End If
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstDetAllow Where ClassCode = 1 And AllowFlag = 1 And AstAccCode In (11301, 61101)")) < 2 Then RPJobsTests.Allowed("11301", "61101")
+        RPJobsTests.FromMali(Sub(F)
+            F.TempDocNo.Text = "جديد"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter))))
+            F.dtpLogin.Text = "1405/04/10" : Members.Invoke(F.dtpLogin, "OnLeave", EventArgs.Empty)
+            F.DocDesc.Text = "فروش نسيه"
+            For Each C In {Tuple.Create(1, 1, "11301"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 4, "1001"), Tuple.Create(1, 5, "1001"), Tuple.Create(1, 6, "فروش"), Tuple.Create(1, 7, "6000"),
+                           Tuple.Create(2, 1, "61101"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 4, "1001"), Tuple.Create(2, 5, "1001"), Tuple.Create(2, 6, "فروش"), Tuple.Create(2, 8, "6000")}
+                Assert.Empty(Dialogs.Answering(Sub() BuyConfigJobsTests.Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+            Next
+            Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+            No = CInt(F.TempDocNo.Text)
+        End Sub)
     End Sub
 
     ' The journal (مشاهده دفتر روزنامه) of 1405/04/10 shows each line's voucher, date, account, text and amounts under their captions.
@@ -31,7 +45,7 @@ Public Class MaliJobs4Tests
                 Dim J = CType(F, Mali.frmObsrvIntDaily)
                 J.FinancYear.Text = "1405" : J.SDocDate.Text = "/04/10" : J.EDocDate.Text = "/04/10"
                 Assert.Empty(MaliJobsTests.Yes(Sub() Members.Invoke(J.EDocDate, "OnKeyDown", New KeyEventArgs(Keys.Return))))
-                Assert.Equal({"شماره سند تاريخ كد معين شرح بدهكار بستانكار", "9981 1405/04/10 11301 فروش 6000 0", "9981 1405/04/10 61101 فروش 0 6000"}, Seen(J.DailyGrid))
+                Assert.Equal({"شماره سند تاريخ كد معين شرح بدهكار بستانكار", No & " 1405/04/10 11301 فروش 6000 0", No & " 1405/04/10 61101 فروش 0 6000"}, Seen(J.DailyGrid))
             End Sub)
         Finally
             Voucher(False)
@@ -47,7 +61,7 @@ Public Class MaliJobs4Tests
                 Dim O = CType(F, Mali.frmObvTotAllDoc)
                 O.SDocDate.Text = "1405/04/10" : O.EDocDate.Text = "1405/04/10" : O.AccCode.Text = "113"
                 Assert.Empty(Dialogs.Answering(Sub() O.cmdFieldRet.PerformClick()))
-                Assert.Equal({"شماره سند تاريخ شرح بدهكار بستانكار", "9981 1405/04/10 فروش 6000 0"}, Seen(O.AllTotalPageGrid))
+                Assert.Equal({"شماره سند تاريخ شرح بدهكار بستانكار", No & " 1405/04/10 فروش 6000 0"}, Seen(O.AllTotalPageGrid))
             End Sub)
         Finally
             Voucher(False)
@@ -78,7 +92,7 @@ Public Class MaliJobs4Tests
                            M.Close()
                        End Try
                    End Sub)
-            Assert.Equal({"شماره سند تاريخ شرح بدهكار بستانكار", "9981 1405/04/10 فروش 6000 0"}, Found)
+            Assert.Equal({"شماره سند تاريخ شرح بدهكار بستانكار", No & " 1405/04/10 فروش 6000 0"}, Found)
         Finally
             Voucher(False)
         End Try

@@ -6,8 +6,8 @@ Public Class MaliTests
     Public Sub New()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   ' SQL: a cash line with no detail and a sales line with a cost centre only: 012's voucher screen refuses them (the accounts ask for a detail)
-                   ' and has no cost-centre column; 007's dates a voucher today whatever its date box says (nothing calls its SemiDocDate_Valid).
+                   ' SQL: a cash line with no detail and a sales line with a cost centre only: both voucher screens refuse them while these accounts ask for a
+                   ' detail (a fresh database's do), and 012's has no cost-centre column.
                    SQLLib.ExecuteX("Delete From A_AccDocItems Where TempDocNo In (9901, 9902) Delete From A_AccDocuments Where TempDocNo In (9901, 9902) " &
                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9901, N'فروش نسيه', 20415, N'1405/11/20') " &
                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9902, N'وصول از مشتري', 20416, N'1405/11/21') " &

@@ -646,7 +646,7 @@ Public Class RPJobsTests
         End Sub)
     End Sub
 
-    Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
+    Friend Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Dim M As New frmMain
