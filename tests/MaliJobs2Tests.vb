@@ -48,7 +48,7 @@ Public Class MaliJobs2Tests
     End Sub
 
     ' Two balanced vouchers of 1405/03/10-11 of our own numbers: sales on credit to detail 1001, then cash received.
-    ' SQL: the transfer keeps their numbers apart from the destination's (1, 2); the voucher screen gives the year's next number, which no user types.
+    ' SQL: the transfer needs numbers apart from the destination's (1, 2); 012's voucher screen turns a typed number above the year's next into the next.
     Private Shared Sub Vouchers(ByVal Keep As Boolean)
         Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9971 Exec A_spDeleteDoc N'1405', 9972 " & If(Not Keep, "",
                    "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9971, 9971, N'فروش نسيه', " & DateConvert.DtoN("1405/03/10") & ", N'1405/03/10', 20, 1) " &
