@@ -208,12 +208,25 @@ Public Class MaliJobs2Tests
     Public Sub GoodsSearchedByFeature()
         Dim Features As Integer
         Ui.Run(Sub() Features = CInt(TestDb.Scalar("Select Count(*) From GoodCatFeature")))
+        ' SQL: the feature names (GoodCatFeature) and category 9981 with the first two: no screen writes the names, and "معرفي طبقه" keeps its feature
+        ' columns hidden (nothing shows them) and saves no hidden column. Its three goods and their features are entered on "معرفي كالا".
         Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodCatFeature (SpecDesc1, SpecDesc2) Select N'رنگ', N'اندازه' Where Not Exists (Select 1 From GoodCatFeature) " &
                    "Delete From GoodCompInfo Where GoodCode Like N'99810_' Delete From Good Where GoodCode Like N'99810_' Delete From GoodCategory Where CatCode = 9981 " &
-                   "Insert Into GoodCategory (CatCode, CatName, SpecDesc1, SpecDesc2) Values (9981, N'پوشاك', 1, 1) " &
-                   "Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'998101', N'پيراهن قرمز بزرگ', 9981, N'عدد') Insert Into GoodCompInfo (GoodCode, Spec1, Spec2) Values (N'998101', N'قرمز', N'بزرگ') " &
-                   "Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'998102', N'پيراهن آبي بزرگ', 9981, N'عدد') Insert Into GoodCompInfo (GoodCode, Spec1, Spec2) Values (N'998102', N'آبي', N'بزرگ') " &
-                   "Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'998103', N'پيراهن قرمز كوچك', 9981, N'عدد') Insert Into GoodCompInfo (GoodCode, Spec1, Spec2) Values (N'998103', N'قرمز', N'كوچك')"))
+                   "Insert Into GoodCategory (CatCode, CatName, SpecDesc1, SpecDesc2) Values (9981, N'پوشاك', 1, 1)"))
+        For Each Gd In {({"998101", "پيراهن قرمز بزرگ", "قرمز", "بزرگ"}), ({"998102", "پيراهن آبي بزرگ", "آبي", "بزرگ"}), ({"998103", "پيراهن قرمز كوچك", "قرمز", "كوچك"})}
+            MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+                Dim G = CType(F, InvAcc.frmGood)
+                G.cmbCatCode.SelectedValue = 9981
+                Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+                Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+                G.GoodCode.Text = Gd(0)
+                Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+                G._dcmCountunit_1.Text = "عدد"
+                G._dcmSpec_1.Text = Gd(2) : G._dcmSpec_2.Text = Gd(3)
+                G.GoodName.Text = Gd(1)
+                Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+            End Sub)
+        Next
         Try
             MaliJobsTests.FromRibbon("فرم جستجوي كالا بر حسب ويژگي", Sub(F)
                 Dim S = CType(F, Mali.frmDetSpecSearch)
