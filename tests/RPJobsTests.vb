@@ -477,7 +477,7 @@ Public Class RPJobsTests
     <Fact>
     Public Sub OverdueInvoiceIsListedAndPutInATypeGroup()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        ' SQL: an invoice dated 1405/02/01 with 10 credit days; 011's sales manager, the screen that issues sale invoices, dates them today without credit days.
+        ' SQL: an invoice dated 1405/02/01 with 10 credit days; the screens that issue sale invoices (006's صدور فاکتور, 011's sales manager) date them today without credit days.
         SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 " &
                         "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0)")
         ZenriRiaJobs6Tests.TypeGroup(9461, "پيگيري حقوقي")
