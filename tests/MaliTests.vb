@@ -6,8 +6,8 @@ Public Class MaliTests
     Public Sub New()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   ' SQL: a cash line with no detail and a sales line with a cost centre only: both voucher screens refuse them while these accounts ask for a
-                   ' detail (a fresh database's do), and 012's has no cost-centre column.
+                   ' SQL: the sale puts a detail on 11301 and only a cost centre on 61101 in one voucher: 012's voucher screen has no cost-centre column,
+                   ' and 007's takes a detail only on an account that asks for a cost centre too (its BeforeEdit), which it then requires.
                    SQLLib.ExecuteX("Delete From A_AccDocItems Where TempDocNo In (9901, 9902) Delete From A_AccDocuments Where TempDocNo In (9901, 9902) " &
                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9901, N'فروش نسيه', 20415, N'1405/11/20') " &
                        "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9902, N'وصول از مشتري', 20416, N'1405/11/21') " &
