@@ -4,15 +4,16 @@ Imports Xunit
 ' 012_Mali's year-end from the ribbon: the P&L voucher, then the closing and opening vouchers, over a balanced voucher of 1405 (cash against sales).
 Public Class MaliClosingTests
     Public Sub New()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 311, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 311) " &
-                       "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'سود و زيان انباشته', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
-                       "Update Z_Config Set CloseAst = 31101 Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9921 Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9921 " &
-                       "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9921, N'فروش نقدي', 20400, N'1405/11/05') " &
-                       "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9921, 11101, N'فروش', 3000000, 0) " &
-                       "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9921, 61101, N'فروش', 0, 3000000)")
-               End Sub)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ' The retained earnings' accounts 311/31101, added on "فرم معرفي حسابها".
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 31101")) = 0 Then MaliJobsTests.Accounts("311", "31101", "سود و زيان انباشته")
+        ' No screen writes z_config.CloseAst (014's settings have no box for it).
+        Ui.Run(Sub() SQLLib.ExecuteX("Update Z_Config Set CloseAst = 31101"))
+        ' The cash sale, typed once on "صدور سند" (its accounts ask for a detail: the warehouses' class allowed on 014 first).
+        If CInt(TestDb.Scalar("Select Count(*) From A_AccDocuments Where FinancYear = N'1405' And DocDesc = N'فروش نقدي'")) = 0 Then
+            FreshDbJobs2Tests.WarehousesAllowed()
+            MaliJobsTests.Voucher("1405/11/05", "فروش نقدي", {"11101", "1001", "فروش", "3000000", "", "61101", "1001", "فروش", "", "3000000"})
+        End If
     End Sub
 
     ' Clicks the "مالي" tab's button of that caption, presses the screen's save answering Yes, and hands Check the screen and the message texts.
@@ -77,7 +78,12 @@ Public Class MaliClosingTests
     <Fact>
     Public Sub ClosingAndOpeningVouchersCarryTheBalancesIntoTheNextYear()
         Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406' Insert Into A_FinancYearInf (FinancYear, StartDate, EndDate, FinancRow) Values (N'1406', 20455, 20819, 1406)")
+                   SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406'")
+                   MaliJobsTests.FromRibbon("تعريف سال مالي", Sub(F)
+                       Dim Y = CType(F, Mali.frmAccFinYear)
+                       Y.dcmFinancYear.Text = "1406" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+                       Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() Y.cmdSave.PerformClick()))
+                   End Sub)
                    Dim Cash = CDec(TestDb.Scalar("Select Sum(DebtPrice - CredPrice) From A_AccDocItems Where FinancYear = N'1405' And AstAccCode = 11101"))
                    Try
                        SavedFromRibbon(Of Mali.frmAccCloseDoc)("سند اختتاميه و افتتاحيه", Function(F) F.cmdSave, Sub(C, Texts)

@@ -4,11 +4,9 @@ Imports Xunit
 ' 012_Mali's jobs from the ribbon's "مالي" tab as a user takes them: the voucher typed by hand, the fiscal year, the legal books, the detail code, the drill-downs.
 Public Class MaliJobsTests
     Public Sub New()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   ' The subsidiary accounts take the detail class "انبارها" (as 014's frmAstIdentDetailAllow allows it).
-                   SQLLib.ExecuteX("Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11101, 11301, 61101)")
-               End Sub)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ' The subsidiary accounts take the detail class "انبارها", ticked once on 014's list.
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstDetAllow Where ClassCode = 1 And AllowFlag = 1 And AstAccCode In (11101, 11301, 61101)")) < 3 Then RPJobsTests.Allowed("11101", "11301", "61101")
     End Sub
 
     ' Clicks the tab's button of that caption (the last of that name) and hands the screen it opened to Check.
@@ -70,11 +68,48 @@ Public Class MaliJobsTests
     End Sub
 
     ' A new voucher on "صدور سند" of date DocDate and text Desc, ready for its lines.
-    Private Shared Sub Begun(ByVal D As Mali.frmAccDocuments, ByVal DocDate As String, ByVal Desc As String)
+    Friend Shared Sub Begun(ByVal D As Mali.frmAccDocuments, ByVal DocDate As String, ByVal Desc As String)
         D.TempDocNo.Text = "جديد"
         Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
         D.SemiDocDate.Text = DocDate : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
         D.DocDesc.Text = Desc
+    End Sub
+
+    ' A voucher typed on "صدور سند" of date DocDate and text Desc, its lines five cells by five (subsidiary account, detail, text, debit, credit; "" left
+    ' untyped), saved and given the status of that index if Status is given; returns its number.
+    Friend Shared Function Voucher(ByVal DocDate As String, ByVal Desc As String, ByVal Cells As String(), Optional ByVal Status As Integer = -1) As Integer
+        Dim No = 0
+        FromRibbon("صدور سند", Sub(F)
+            Dim D = CType(F, Mali.frmAccDocuments)
+            Begun(D, DocDate, Desc)
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               For I = 0 To Cells.Length - 1
+                                                   If Cells(I) <> "" Then Typed(D.fgList, I \ 5 + 1, {2, 1, 3, 4, 5}(I Mod 5), Cells(I))
+                                               Next
+                                           End Sub))
+            Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+            If Status >= 0 Then Assert.Empty(Yes(Sub() D.cmbDocStatus.SelectedIndex = Status))
+            No = CInt(D.TempDocNo.Text)
+        End Sub)
+        Return No
+    End Function
+
+    ' Total account Total and its subsidiary Ast, both named Desc, added under the first subgroup on "فرم معرفي حسابها" (the total's nature: credit).
+    Friend Shared Sub Accounts(ByVal Total As String, ByVal Ast As String, ByVal Desc As String)
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
+            Dim D = CType(F, Sale.frmAccDefinition)
+            Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                  T.txtTotalAccCode.Text = Total : T.txtTotalAccDesc.Text = Desc
+                                                                                                  T.AccNature(1).Checked = True
+                                                                                                  T.cmdSave.PerformClick()
+                                                                                              End Sub))
+            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = Total), 0)
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                A.txtAstAccCode.Text = Ast : A.txtAstAccDesc.Text = Desc
+                                                                                                A.cmdSave.PerformClick()
+                                                                                            End Sub))
+        End Sub)
     End Sub
 
     Private Shared Function Lines(ByVal No As Integer) As String()
@@ -151,15 +186,8 @@ Public Class MaliJobsTests
     ' and the next total number; taking the books back sets both to 0 again (an empty number is refused first).
     <Fact>
     Public Sub LegalBooksPostedAndTakenBack()
-        Ui.Run(Sub()
-                   Dim Sql = "Exec A_spDeleteDoc N'1405', 9931 Exec A_spDeleteDoc N'1405', 9932 Exec A_spDeleteDoc N'1405', 9933 "
-                   For Each D In {(9931, 20094, "1405/01/05", 2), (9932, 20095, "1405/01/06", 2), (9933, 20096, "1405/01/07", 0)}
-                       Sql &= "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, DocStatus, SystemCode, UserCode) Values (N'1405', " & D.Item1 & ", N'سند " & D.Item1 & "', " & D.Item2 & ", N'" & D.Item3 & "', " & D.Item4 & ", 20, 1) " &
-                              "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', " & D.Item1 & ", 11101, 1001, N'نقد', 1000000, 0) " &
-                              "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', " & D.Item1 & ", 61101, 1001, N'نقد', 0, 1000000) "
-                   Next
-                   SQLLib.ExecuteX(Sql)
-               End Sub)
+        ' Two confirmed vouchers and an unconfirmed one, typed on "صدور سند".
+        Dim L = {("1405/01/05", 2), ("1405/01/06", 2), ("1405/01/07", -1)}.Select(Function(D) Voucher(D.Item1, "سند نقد", {"11101", "1001", "نقد", "1000000", "", "61101", "1001", "نقد", "", "1000000"}, D.Item2)).ToArray
         Dim Al As Integer, Tot As Integer
         Try
             FromRibbon("ثبت در دفاتر قانوني", Sub(F)
@@ -171,7 +199,7 @@ Public Class MaliJobsTests
                 Assert.Equal({".برخي اسناد در اين محدوده تاييد نشده‌اند"}, Yes(Sub() T.cmdLoad.PerformClick()))
                 T.End_Date.Text = "1405/01/06"
                 Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
-                Assert.Equal({(Al + 1) & " 9931 1405/01/05", (Al + 2) & " 9932 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
+                Assert.Equal({(Al + 1) & " " & L(0) & " 1405/01/05", (Al + 2) & " " & L(1) & " 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
                 Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
                 ' The total voucher's items: each general account's debit and credit (lines typed by hand carry only their subsidiary account).
                 T.cmdshowtot.PerformClick()
@@ -184,7 +212,7 @@ Public Class MaliJobsTests
                     I.Close()
                 End Try
             End Sub)
-            Assert.Equal({"9931 " & (Al + 1) & " " & Tot, "9932 " & (Al + 2) & " " & Tot, "9933 0 0"}, Numbers())
+            Assert.Equal({L(0) & " " & (Al + 1) & " " & Tot, L(1) & " " & (Al + 2) & " " & Tot, L(2) & " 0 0"}, Numbers(L))
             FromRibbon("برگشت دفاتر قانوني", Sub(F)
                 Dim B = CType(F, Mali.frmTotalDocBack)
                 Assert.Equal({Tot.ToString, Tot.ToString}, {B.FromNo.Text, B.ToNo.Text})
@@ -193,31 +221,38 @@ Public Class MaliJobsTests
                 B.ToNo.Text = Tot.ToString
                 Assert.Contains(".برگشت دفاتر با موفقيت انجام شد", Yes(Sub() B.cmdBack.PerformClick()))
             End Sub)
-            Assert.Equal({"9931 0 0", "9932 0 0", "9933 0 0"}, Numbers())
+            Assert.Equal({L(0) & " 0 0", L(1) & " 0 0", L(2) & " 0 0"}, Numbers(L))
         Finally
-            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9931 Exec A_spDeleteDoc N'1405', 9932 Exec A_spDeleteDoc N'1405', 9933"))
+            Ui.Run(Sub() SQLLib.ExecuteX(String.Concat(L.Select(Function(N) "Exec A_spDeleteDoc N'1405', " & N & " "))))
         End Try
     End Sub
 
-    Private Shared Function Numbers() As String()
+    Private Shared Function Numbers(ByVal L As Integer()) As String()
         Dim N As String() = Nothing
-        Ui.Run(Sub() N = SQLLib.SelectX("Select TempDocNo, AlDocNo, TotalDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo Between 9931 And 9933 Order By TempDocNo").Rows.Cast(Of DataRow).
+        Ui.Run(Sub() N = SQLLib.SelectX("Select TempDocNo, AlDocNo, TotalDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (" & String.Join(", ", L) & ") Order By TempDocNo").Rows.Cast(Of DataRow).
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
-    ' Two balanced vouchers of 1405/02/10-11 of our own numbers (sales on credit to 1001, then cash received), posted to the books under the same numbers.
+    ' Two balanced vouchers of 1405/02/10-11 typed on "صدور سند" (sales on credit to 1001, then cash received), confirmed and posted to the books; their numbers.
+    Private Shared Nos As Integer() = {}
     Private Shared Sub TwoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942 " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9941, 9941, N'فروش نسيه', 20130, N'1405/02/10', 20, 1) " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, AlDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9942, 9942, N'وصول', 20131, N'1405/02/11', 20, 1) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 11301, 1001, N'فروش', 12000000, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9941, 61101, 1001, N'فروش', 0, 12000000) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11101, 1001, N'وصول', 5000000, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9942, 11301, 1001, N'وصول', 0, 5000000)"))
+        Nos = {Voucher("1405/02/10", "فروش نسيه", {"11301", "1001", "فروش", "12000000", "", "61101", "1001", "فروش", "", "12000000"}, 2),
+               Voucher("1405/02/11", "وصول", {"11101", "1001", "وصول", "5000000", "", "11301", "1001", "وصول", "", "5000000"}, 2)}
+        FromRibbon("ثبت در دفاتر قانوني", Sub(F)
+            Dim T = CType(F, Mali.frmTotalDoc)
+            T.End_Date.Text = "1405/02/11"
+            Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
+            Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
+        End Sub)
     End Sub
 
+    ' The permanent number (in the books) of voucher No.
+    Private Shared Function Al(ByVal No As Integer) As Integer
+        Return CInt(TestDb.Scalar("Select AlDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No))
+    End Function
+
     Private Shared Sub NoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9941 Exec A_spDeleteDoc N'1405', 9942"))
+        Ui.Run(Sub() SQLLib.ExecuteX(String.Concat(Nos.Select(Function(N) "Exec A_spDeleteDoc N'1405', " & N & " "))))
     End Sub
 
     ' The journal of 1405/02/10-11 lists the four lines voucher by voucher with their sums (a start after the end is refused); the voucher button opens the focused line's voucher.
@@ -231,14 +266,14 @@ Public Class MaliJobsTests
                 Assert.Equal({"تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد"}, Yes(Sub() Key(J.EDocDate, Keys.Return)))
                 J.SDocDate.Text = "/02/10" : J.EDocDate.Text = "/02/11"
                 Assert.Empty(Yes(Sub() Key(J.EDocDate, Keys.Return)))
-                Assert.Equal({"9941 11301 12000000 0", "9941 61101 0 12000000", "9942 11101 5000000 0", "9942 11301 0 5000000"},
+                Assert.Equal({Nos(0) & " 11301 12000000 0", Nos(0) & " 61101 0 12000000", Nos(1) & " 11101 5000000 0", Nos(1) & " 11301 0 5000000"},
                              J.adcIntDailySource.Cast(Of Object).Select(Function(R) CStr(R("DocNo") & " " & R("AccCode") & " " & Val(CStr(R("DebtPrice"))) & " " & Val(CStr(R("CredPrice"))))).ToArray())
                 Assert.Equal({17000000.0, 17000000.0}, {Val(J.SumDebt.Text.Replace(",", "")), Val(J.SumCred.Text.Replace(",", ""))})
                 J.adcIntDailySource.Position = 2
                 Yes(Sub() J.cmdShowDoc.PerformClick())
                 Dim V = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmDocumentRecodring")
                 Try
-                    Assert.Equal("9942", V.Controls.Find("TempDocNo", True).Single.Text)
+                    Assert.Equal(CStr(Nos(1)), V.Controls.Find("TempDocNo", True).Single.Text)
                 Finally
                     V.Close()
                 End Try
@@ -251,15 +286,13 @@ Public Class MaliJobsTests
     ' renumbers it to 7702 with its voucher line; the ribbon's code change refuses a code that does not exist and brings it back to 7701.
     <Fact>
     Public Sub DetailApprovedAndItsCodeChanged()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702) Exec A_spDeleteDoc N'1405', 9951 " &
-                   "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (7701, N'انبار فرعي', 1) " &
-                   "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9951, N'انتقال', 20140, N'1405/02/20', 20, 1) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 7701, N'انتقال', 100, 0) " &
-                   "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9951, 11101, 1001, N'انتقال', 0, 100)"))
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+        ZenriRiaJobs5Tests.Account(1, 7701, "انبار فرعي")
+        Dim DNo = Voucher("1405/02/20", "انتقال", {"11101", "7701", "انتقال", "100", "", "11101", "1001", "انتقال", "", "100"})
         Dim Codes = Function() As String
                         Dim R As String = Nothing
                         Ui.Run(Sub() R = CStr(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7701") & " " & TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 7702") & " " &
-                                              TestDb.Scalar("Select Sum(DetailAccCode) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9951")))
+                                              TestDb.Scalar("Select Sum(DetailAccCode) From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & DNo)))
                         Return R
                     End Function
         Try
@@ -297,7 +330,7 @@ Public Class MaliJobsTests
             End Sub)
             Assert.Equal("1 0 8702", Codes())
         Finally
-            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', 9951 Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & DNo & " Delete From A_DetailAccIdent Where DetailAccCode In (7701, 7702)"))
         End Try
     End Sub
     ' The rows of a grid, its cells of the given columns joined by spaces.
@@ -340,7 +373,7 @@ Public Class MaliJobsTests
                         End If
                     End Sub)
                 Assert.Empty(Texts)
-                Assert.Equal({"1001 17000000 17000000", "11101 5000000 0", "11301 12000000 5000000", "61101 0 12000000", "9941 12000000 0", "9942 0 5000000"}, Seen.ToArray())
+                Assert.Equal({"1001 17000000 17000000", "11101 5000000 0", "11301 12000000 5000000", "61101 0 12000000", Al(Nos(0)) & " 12000000 0", Al(Nos(1)) & " 0 5000000"}, Seen.ToArray())
             End Sub)
         Finally
             NoVouchers()
@@ -435,8 +468,7 @@ Public Class MaliJobsTests
     <Fact>
     Public Sub AccumulatedProfitAndLossVoucherCarriesTheBalance()
         TwoVouchers()
-        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Select 399, N'سود و زيان انباشته', 11, 1 Where Not Exists (Select 1 From A_TotalAccIdent Where TotalAccCode = 399) " &
-                                     "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 39901, N'سود و زيان انباشته', 399 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 39901)"))
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 39901")) = 0 Then Accounts("399", "39901", "سود و زيان انباشته")
         Dim No As Integer = 0
         Try
             FromRibbon("سند سود و زيان انباشته", Sub(F)

@@ -67,11 +67,11 @@ Public Class RPJobs2Tests
     <Fact>
     Public Sub VoucherLinesAccountLabelsOpenTheirBalances()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_AccDocItems Where AstAccCode In (11193, 11194) Delete From A_AstAccIdent Where AstAccCode In (11193, 11194) Delete From A_DetailAccIdent Where DetailAccCode = 9702 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9702, N'شعبه آزمون مانده', 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11193, N'تنخواه مانده آزمون', 111, 1, 0, 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11194, N'صندوق مانده آزمون', 111, 1, 0, 1) " &
-                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11193, 11194)")
+        SQLLib.ExecuteX("Delete From A_AccDocItems Where AstAccCode In (11193, 11194) Delete From A_AstAccIdent Where AstAccCode In (11193, 11194) Delete From A_DetailAccIdent Where DetailAccCode = 9702")
+        ZenriRiaJobs5Tests.Account(1, 9702, "شعبه آزمون مانده")
+        RPJobsTests.Subsidiary(111, 11193, "تنخواه مانده آزمون", 2)
+        RPJobsTests.Subsidiary(111, 11194, "صندوق مانده آزمون", 2)
+        RPJobsTests.Allowed("11193", "11194")
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
@@ -112,10 +112,10 @@ Public Class RPJobs2Tests
     <Fact>
     Public Sub VoucherTakenIntoDraftsAndTurnedIntoANewVoucher()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode & " Delete From A_AstAccIdent Where AstAccCode In (11195, 11196) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11195, N'تنخواه پيش نويس آزمون', 111, 1, 0, 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11196, N'صندوق پيش نويس آزمون', 111, 1, 0, 1) " &
-                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11195, 11196)")
+        SQLLib.ExecuteX("Delete From A_preAccDocItems Where preUserCode = " & Pub1.MyUserCode & " Delete From A_AstAccIdent Where AstAccCode In (11195, 11196)")
+        RPJobsTests.Subsidiary(111, 11195, "تنخواه پيش نويس آزمون", 2)
+        RPJobsTests.Subsidiary(111, 11196, "صندوق پيش نويس آزمون", 2)
+        RPJobsTests.Allowed("11195", "11196")
         Dim No = 0, Listed = "", NewNo = 0
         Ui.Run(Sub()
                    Dim M As New frmMain
@@ -181,11 +181,12 @@ Public Class RPJobs2Tests
     <Fact>
     Public Sub ClearingDiskOfAReceivedChequeIsWrittenForTheDutyBank()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From RecPay Where CheqNo = 970301 Delete From R_BankAccount Where DetailAccCode = 9703 Delete From A_DetailAccIdent Where DetailAccCode = 9703 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9703, N'بانك تجارت جاري شركت', 26) " &
-                        "Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9703, N'0123456789', N'123456') " &
-                        "Insert Into RecPay (FinancYear, DevID, ReceiveNo, RPCode, ReceiveDate, StrReceiveDate, Price, CheqNo, strCheqDate, BankName, Account, RPPerson, StatusDate, StrStatusDate, lastStatus) " &
-                        "Values (N'1405', 1, 9703, 1, 20100, N'1405/01/11', 2500000, 970301, N'1405/10/15', N'بانك ملي', N'9988', N'مشتري نقدي', 20100, N'1405/01/11', 1)")
+        SQLLib.ExecuteX("Delete From RecPay Where CheqNo = 970301 Delete From R_BankAccount Where DetailAccCode = 9703 Delete From A_DetailAccIdent Where DetailAccCode = 9703")
+        ZenriRiaJobs5Tests.Account(26, 9703, "بانك تجارت جاري شركت")
+        ' SQL: the bank's account and branch code (R_BankAccount), which no screen of the suite writes.
+        SQLLib.ExecuteX("Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9703, N'0123456789', N'123456')")
+        RPJobsTests.Seeded()
+        RPJobsTests.ChequeReceived("970301", 2500000, "بانك ملي", "9988", "1405/01/11", "1405/10/15")
         Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i19-clear.dat")
         IO.File.Delete(Path)
         FromRibbon("ساخت دیسک کلر", Sub(F)

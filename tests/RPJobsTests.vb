@@ -4,15 +4,56 @@ Imports Xunit
 
 ' 007_RP as its ribbon tab "دريافت و پرداخت" opens it: receipts and payments with their vouchers, cheque statuses, cheque books, banks, sources and uses.
 Public Class RPJobsTests
-    ' A customer, a supplier and a bank (detail accounts), a source of receipts and a use of payments (sources/uses whose accounts ask for a detail account).
+    ' A customer, a supplier and a bank (detail accounts entered on "معرفي طبقات تفصیل"), a source of receipts and a use of payments on 11301
+    ' (entered on "معرفي منابع" / "معرفي مصارف"; the account asks for a detail account); each entered only where missing (or another test's row stands).
     Friend Shared Sub Seeded()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9401, 9402, 9412) Delete From RecPayType Where RPID In (9401, 9402) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9412, N'بانك صادرات جاري', 26) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9401, N'مشتري نقدي', 3) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9402, N'تامين كننده چكي', 3) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9401, 1, N'وصول مطالبات مشتري', 11301) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9402, 2, N'پرداخت به تامين كننده', 11301)")
+        For Each D In {(26, 9412, "بانك صادرات جاري"), (3, 9401, "مشتري نقدي"), (3, 9402, "تامين كننده چكي")}
+            If CInt(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = " & D.Item2 & " And DetailAccDesc = N'" & D.Item3 & "'")) > 0 Then Continue For
+            SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = " & D.Item2)
+            ZenriRiaJobs5Tests.Account(D.Item1, D.Item2, D.Item3)
+        Next
+        For Each S In {("معرفي منابع", 9401, "وصول مطالبات مشتري"), ("معرفي مصارف", 9402, "پرداخت به تامين كننده")}
+            If CInt(TestDb.Scalar("Select Count(*) From RecPayType Where RPID = " & S.Item2)) > 0 Then Continue For
+            FromRibbon(S.Item1, 0, Sub(G)
+                Dim F = CType(G, RP.frmSUse)
+                If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+                F.RPID.Text = CStr(S.Item2)
+                F.RPDsc.Text = S.Item3
+                Assert.Empty(Accounted(F, "حسابهاي دريافتني تجاري"))
+                Assert.Empty(Shown(Sub() F.cmdSave.PerformClick()))
+            End Sub)
+        Next
+    End Sub
+
+    ' Subsidiary account Code (Desc) under total account Total, added with a right-click on its node of "نمودار درختي حسابها"; Asked ticks the
+    ' detail levels (1 to 3) it asks for.
+    Friend Shared Sub Subsidiary(ByVal Total As Integer, ByVal Code As Integer, ByVal Desc As String, ByVal ParamArray Asked As Integer())
+        MainTests.FromRibbon("فروش", "نمودار درختي حسابها", Sub(F)
+            Dim T = CType(F, Sale.frmAccTree)
+            Dim N = T.TreeView1.Nodes.Find("T" & Total, True)(0)
+            N.EnsureVisible()
+            Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() T.mInsertAst.PerformClick(), Sub(D)
+                                                                                                  D.txtAstAccCode.Text = CStr(Code) : D.txtAstAccDesc.Text = Desc
+                                                                                                  D.chkDetailCode.Checked = Asked.Contains(1)
+                                                                                                  D.chkDetailCode2.Checked = Asked.Contains(2)
+                                                                                                  D.chkDetailCode3.Checked = Asked.Contains(3)
+                                                                                                  D.cmdSave.PerformClick()
+                                                                                                  If D.Visible Then D.Close()
+                                                                                              End Sub))
+        End Sub)
+    End Sub
+
+    ' The warehouses' class (1) ticked for the subsidiary accounts Accs on 014's "طبقات تفصيل مجاز حسابهاي معين" (as FreshDbJobs2Tests.WarehousesAllowed).
+    Friend Shared Sub Allowed(ByVal ParamArray Accs As String())
+        AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز حسابهاي معين", Sub(F)
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "vsfGoodList")
+            For Each Acc In Accs
+                BuyConfigJobsTests.Typed(G, Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = Acc AndAlso G.get_TextMatrix(X, 3) = "1"), 5, "True")
+            Next
+            Assert.Equal({"عمليات ثبت به درستي انجام شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
     End Sub
 
     ' Runs an action answering its message boxes and the error list (Errdlg); returns their texts.
@@ -107,8 +148,8 @@ Public Class RPJobsTests
         End Sub)
     End Sub
 
-    ' A received cheque of the customer on a bank with its account number, entered from the ribbon's receipt screen (on the day given, or today); returns its receipt number.
-    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal, Optional ByVal Bank As String = "بانك ملت", Optional ByVal Account As String = "100200", Optional ByVal Day As String = "") As Integer
+    ' A received cheque of the customer on a bank with its account number, entered from the ribbon's receipt screen (on the day given, or today; due on Due); returns its receipt number.
+    Friend Shared Function ChequeReceived(ByVal CheqNo As String, ByVal Price As Decimal, Optional ByVal Bank As String = "بانك ملت", Optional ByVal Account As String = "100200", Optional ByVal Day As String = "", Optional ByVal Due As String = "1405/12/10") As Integer
         Dim No = 0
         FromRibbon("دريافت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
@@ -118,7 +159,7 @@ Public Class RPJobsTests
             F.BankName.SelectedValue = Bank
             F.Account.Text = Account
             F.SerialNo.Text = "99887766" & CheqNo.PadLeft(8, "0"c)
-            F.StrCheqDate.Text = "1405/12/10"
+            F.StrCheqDate.Text = Due
             F.Branch.SelectedIndex = 0
             Row(F, 9401, "مشتري نقدي", Price, "چك مشتري")
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
@@ -158,8 +199,8 @@ Public Class RPJobsTests
     <Fact>
     Public Sub ChequeBookOfABankIsSavedFromItsListAndACountOfZeroIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9411, N'بانك ملت شعبه مركزي', 26)")
+        SQLLib.ExecuteX("Delete From ChequeSerials Where DetailCode2 = 9411 Delete From A_DetailAccIdent Where DetailAccCode = 9411")
+        ZenriRiaJobs5Tests.Account(26, 9411, "بانك ملت شعبه مركزي")
         FromRibbon("تعريف دسته چك", 0, Sub(G)
             Dim F = CType(G, RP.frmCheqDefMain)
             Dim N = F.fgList.Rows
@@ -329,11 +370,16 @@ Public Class RPJobsTests
     <Fact>
     Public Sub VoucherEnteredByHandWithAStandardArticleIsSavedBalancedAndAnUnbalancedOneIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (11191, 11192) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11191, N'تنخواه گردان آزمون', 111, 1, 0, 1) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition, AccCondition2, AccCondition3) Values (11192, N'صندوق شعبه آزمون', 111, 1, 0, 1) " &
-                        "Update A_AstDetAllow Set AllowFlag = 1 Where ClassCode = 1 And AstAccCode In (11191, 11192) " &
-                        "Delete From A_ArticleIdent Where ArticleCode = 9441 Insert Into A_ArticleIdent (ArticleCode, ArticleDesc) Values (9441, N'شارژ تنخواه گردان')")
+        ' Two cash accounts asking for a second detail, the warehouses' class allowed for them, and the standard article, on their screens.
+        Subsidiary(111, 11191, "تنخواه گردان آزمون", 2)
+        Subsidiary(111, 11192, "صندوق شعبه آزمون", 2)
+        Allowed("11191", "11192")
+        MaliJobsTests.FromRibbon("معرفي آرتيكل سند", Sub(F)
+            Dim A = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "dgArticle")
+            Members.Invoke(A, "OnKeyDown", New KeyEventArgs(Keys.Down)) ' Down on the list starts a new row
+            BuyConfigJobsTests.Typed(A, A.Rows - 1, 0, "شارژ تنخواه گردان")
+            Assert.Empty(Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+        End Sub)
         Dim No = 0
         FromMali(Sub(F)
             F.TempDocNo.Text = "جديد"
@@ -431,6 +477,7 @@ Public Class RPJobsTests
     <Fact>
     Public Sub OverdueInvoiceIsListedAndPutInATypeGroup()
         Ui.Run(AddressOf TestDb.LoggedIn)
+        ' SQL: an invoice dated 1405/02/01 with 10 credit days; the screens that issue sale invoices (006's صدور فاکتور, 011's sales manager) date them today without credit days.
         SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461 " &
                         "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9461, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0)")
         ZenriRiaJobs6Tests.TypeGroup(9461, "پيگيري حقوقي")
@@ -452,7 +499,8 @@ Public Class RPJobsTests
     Public Sub PrintedChequeIsListedByItsPayeeAndItsStateIsSet()
         Dim States As New List(Of String), Payee = "شركت آزمون چاپ " & Environment.TickCount
         Seeded()
-        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9471 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9471, N'" & Payee & "', 3)")
+        SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode = 9471")
+        ZenriRiaJobs5Tests.Account(3, 9471, Payee)
         FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.StrCheqDate.Text = "1405/10/20"
@@ -530,9 +578,14 @@ Public Class RPJobsTests
     <Fact>
     Public Sub SubsidiaryLedgerFromTheTrialBalanceListsTheReceiptsLine()
         Seeded()
-        SQLLib.ExecuteX("Delete From RecPayType Where RPID = 9481 Delete From A_AstAccIdent Where AstAccCode = 61181 " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode, AccCondition) Values (61181, N'درآمد خدمات آزمون', 611, 0) " &
-                        "Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9481, 1, N'درآمد خدمات', 61181)")
+        Subsidiary(611, 61181, "درآمد خدمات آزمون", 1)
+        FromRibbon("معرفي منابع", 0, Sub(G)
+            Dim S = CType(G, RP.frmSUse)
+            If S.cmdIns.Text = "اضافه" Then S.cmdIns.PerformClick()
+            S.RPID.Text = "9481" : S.RPDsc.Text = "درآمد خدمات"
+            Assert.Empty(Accounted(S, "درآمد خدمات آزمون"))
+            Assert.Empty(Shown(Sub() S.cmdSave.PerformClick()))
+        End Sub)
         FromRibbon("دريافت نقدي", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.ntxtPrice.Value = 440000
@@ -593,7 +646,7 @@ Public Class RPJobsTests
         End Sub)
     End Sub
 
-    Private Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
+    Friend Shared Sub FromMali(ByVal Check As Action(Of RP.frmDocumentRecodring))
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Dim M As New frmMain
