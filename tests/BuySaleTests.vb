@@ -19,6 +19,7 @@ Public Class BuySaleTests
     Public Sub CircularFilterKeepsTheCircularOfTheFilteredGood()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' 008's circular screens (frmCircular) list only goods of category 11: the circulars of goods 1001, 1002 (category 1) go in by SQL
                    SQLLib.ExecuteX("Delete From GoodAward Where AId In (9901, 9902) Delete From GoodAwardH Where AId In (9901, 9902)" &
                                    " Insert Into GoodAwardH (AId, InDate, FromDate, ToDate, InvClass, Aref) Values (9901, 20100, 20100, 20200, 1, N'0')" &
                                    " Insert Into GoodAwardH (AId, InDate, FromDate, ToDate, InvClass, Aref) Values (9902, 20110, 20110, 20210, 1, N'0')" &

@@ -164,11 +164,15 @@ Public Class InvSaleJobs5Tests
         Dim Gid = Clothes()
         Ui.Run(Sub()
                    SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'" &
-                                   " Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc) Values (N'" & Pub1.objYear.Financyear & "', N'QZM1A6380120260001', 9179, N'سري پاييز')" &
                                    " Insert Into GoodPicture (GoodCode, PicData) Values (N'QZM1A6380120260001', 0x89504E47)")
                End Sub)
         MainTests.FromRibbon("انبار", "تعريف سري ساخت",
                              Sub(F)
+                                 ' the batch entered on the screen first
+                                 C(F, "GoodCode").Text = "QZM1A6380120260001" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
+                                 C(F, "BatchNo").Text = "9179" : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
+                                 C(F, "BatchDsc").Text = "سري پاييز"
+                                 Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C(F, "cmdSave").PerformClick()))
                                  C(F, "GoodCode").Text = "QZM1A6380120260001" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
                                  C(F, "BatchNo").Text = "9179" : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
                                  Assert.Equal("سري پاييز", C(F, "BatchDsc").Text)

@@ -41,6 +41,7 @@ Public Class InvSaleJobs6Tests
     Public Sub SalesRequestTakesTheQuantitiesAndTermsTypedIntoItsCells()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' 008's circular screens (frmCircular) list only goods of category 11: the circulars of goods 1001, 1002 (category 1) go in by SQL
                    SQLLib.ExecuteX("Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (" & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I33')" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1001', 30, 1 From GoodCreditH Where Aref = N'I33'" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 60, 1 From GoodCreditH Where Aref = N'I33'" &
@@ -73,10 +74,10 @@ Public Class InvSaleJobs6Tests
     Public Sub UnitPricingListsTheGoodsOfTheCategoryPickedOrTyped()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Insert Into A_detailGroup (groupCode, groupName) Values (9333, N'همكاران')" &
-                                   " Insert Into GoodCategory (CatCode, CatName, CatType) Values (9333, N'لوازم يدكي', 1)" &
+                   SQLLib.ExecuteX("Insert Into GoodCategory (CatCode, CatName, CatType) Values (9333, N'لوازم يدكي', 1)" &
                                    " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Values (N'9333', N'فيلتر روغن', N'عدد', 9333)")
                End Sub)
+        InvSaleJobsTests.DetailGroup("9333", "همكاران")
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit

@@ -8,6 +8,7 @@ Public Class InvSaleJobs7Tests
     Public Sub SalesRequestDrawsTheQuantityOfEveryRow()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' 008's circular screens (frmCircular) list only goods of category 11: the circulars of goods 1001, 1002 (category 1) go in by SQL
                    SQLLib.ExecuteX("Insert Into GoodCreditH (FromDate, ToDate, Aref) Values (" & DateConvert.DtoN("1400/01/01") & ", " & DateConvert.DtoN("1410/12/29") & ", N'I37')" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1001', 30, 1 From GoodCreditH Where Aref = N'I37'" &
                                    " Insert Into GoodCredit (AId, GoodCode, gaward, gcount) Select AId, N'1002', 60, 1 From GoodCreditH Where Aref = N'I37'")

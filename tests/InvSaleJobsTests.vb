@@ -39,6 +39,7 @@ Public Class InvSaleJobsTests
     Public Sub SalesRequestIsSavedWithTheCreditTermsOfTheCircularInForce()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' 008's circular screens (frmCircular) list only goods of category 11: the circulars of goods 1001, 1002 (category 1) go in by SQL
                    SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 1805 And RDBaseNo In (Select RDBaseNo From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171)" &
                                    " Delete From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171" &
                                    " Delete From GoodCredit Where AId In (Select AId From GoodCreditH Where Aref = N'I17')  Delete From GoodCreditH Where Aref = N'I17'" &
@@ -262,6 +263,38 @@ Public Class InvSaleJobsTests
         Assert.True(G.FinishEditing())
     End Sub
 
+    ' A customers' group added under the root of 013's detail-group tree ("ساختار درختي طبقات تفصيل"), its code and name typed into the group's dialog.
+    Friend Shared Sub DetailGroup(ByVal Code As String, ByVal Name As String)
+        Dim Failed As Exception = Nothing
+        MainTests.FromRibbon("حسابداري انبار", "ساختار درختي طبقات تفصيل", Sub(F)
+            Dim T = CType(F, InvAcc.frmdetailGroup), Root = T.TreeView1.Nodes(0)
+            InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Left)
+            Assert.Empty(Dialogs.Answering(Of InvAcc.frmdetailGroupItem)(Sub()
+                                                                             InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Right)
+                                                                             T.contextpop_new.PerformClick()
+                                                                         End Sub, Sub(E) InvAccJobs2Tests.WhenActive(E, Sub()
+                                                                                                                             E.groupCode.Text = Code : E.groupName.Text = Name
+                                                                                                                             InvAccJobs2Tests.Pressed(E.cmdOk)
+                                                                                                                         End Sub, Sub(Ex) Failed = Ex)))
+        End Sub)
+        If Failed IsNot Nothing Then Throw Failed
+    End Sub
+
+    ' Sets ("code name") typed into the blank row of "معرفي مجموعه ها": the code inserts the set, the name is kept as the user moves on to the new blank row.
+    Friend Shared Sub CompanySets(ByVal ParamArray Sets As String())
+        MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
+                             Sub(F)
+                                 Dim G = CType(F, Sale.frmSetIntroduction).vsfCompanySets
+                                 For Each S In Sets
+                                     Dim R As Integer = G.Rows - 1
+                                     Assert.Empty(Dialogs.Answering(Sub()
+                                                                        Typed(G, R, 1, S.Split(" "c)(0)) : Typed(G, R, 2, S.Substring(S.IndexOf(" ") + 1))
+                                                                        G.Select(G.Rows - 1, 1)
+                                                                    End Sub))
+                                 Next
+                             End Sub)
+    End Sub
+
     ' Supply sources (frmFormula): two rows typed into the blank row are inserted with the next IDs; a changed factor is updated.
     <Fact>
     Public Sub FormulaSourcesAreInsertedThenUpdated()
@@ -334,9 +367,9 @@ Public Class InvSaleJobsTests
     Public Sub UnitPriceListIsSavedOncePerGroupAndDate()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9175) Delete From A_detailGroup Where groupCode = 9175" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9175, N'عمده فروشان')")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9175) Delete From A_detailGroup Where groupCode = 9175")
                End Sub)
+        DetailGroup("9175", "عمده فروشان")
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
@@ -360,9 +393,9 @@ Public Class InvSaleJobsTests
     Public Sub GroupPriceOfAGoodIsSavedThenChanged()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9176) Delete From A_detailGroup Where groupCode = 9176" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9176, N'خرده فروشان')")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9176) Delete From A_detailGroup Where groupCode = 9176")
                End Sub)
+        DetailGroup("9176", "خرده فروشان")
         MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmdetailgroupGoodFee)
@@ -391,6 +424,7 @@ Public Class InvSaleJobsTests
         Dim Lines = "Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'1405' And H.InvCode = 1 And D.GoodCode = N'1001'"
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' a kept stock that differs from the lines: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = 999999 Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'")
                End Sub)
         MainTests.FromRibbon("انبار", "اصلاح موجودي لحظه اي",
@@ -597,6 +631,7 @@ Public Class InvSaleJobsTests
                                    " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9178, 101, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
                                    " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, FinancYear, 1, 9178, 1, N'1002', 3 From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178")
                    SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
+                   ' 7 more kept than the lines give: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
                    InOut = CDbl(TestDb.Scalar("Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'" & Pub1.objYear.Financyear & "' And H.InvCode = 1 And D.GoodCode = N'1002'"))
                End Sub)

@@ -9,9 +9,9 @@ Public Class SaleJobs5Tests
     Public Sub SavedPriceListIsFoundAmongTheListsAndDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9851) Delete From A_detailGroup Where groupCode = 9851" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9851, N'بنكداران')")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9851) Delete From A_detailGroup Where groupCode = 9851")
                End Sub)
+        InvSaleJobsTests.DetailGroup("9851", "بنكداران")
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit, L = P.flxDetail
@@ -127,8 +127,9 @@ Public Class SaleJobs5Tests
     Public Sub SetPickedInTheGridIsDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (986, 987) Insert Into S_CompanySets (SetID, SetDesc) Values (986, N'مجموعه شرق') Insert Into S_CompanySets (SetID, SetDesc) Values (987, N'مجموعه غرب')")
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (986, 987)")
                End Sub)
+        InvSaleJobsTests.CompanySets("986 مجموعه شرق", "987 مجموعه غرب")
         MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmSetIntroduction), G = P.vsfCompanySets
@@ -147,14 +148,20 @@ Public Class SaleJobs5Tests
     Public Sub GroupPriceOfAGoodIsFoundThenDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9856) Delete From A_detailGroup Where groupCode = 9856" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9856, N'داروخانه ها')" &
-                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1001', 0, N'', 3300 From A_detailGroup Where groupCode = 9856" &
-                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1002', 0, N'', 4400 From A_detailGroup Where groupCode = 9856")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9856) Delete From A_detailGroup Where groupCode = 9856")
                End Sub)
+        InvSaleJobsTests.DetailGroup("9856", "داروخانه ها")
         MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmdetailgroupGoodFee)
+                                 ' the group's two prices, each pair typed by its codes and saved
+                                 For Each G In {"1001 3300", "1002 4400"}
+                                     If P.cmdIns.Text = "اضافه" Then P.cmdIns.PerformClick()
+                                     P.Groupcode.Text = "9856" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                     P.GoodCode.Text = G.Split(" "c)(0) : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                     P.Fee.Text = G.Split(" "c)(1) : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                     Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 Next
                                  P.cmdIns.PerformClick()
                                  P.Groupcode.Text = "9856" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                  P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
