@@ -72,12 +72,18 @@ Public Class InvSaleJobs6Tests
     ' (the click comes before the pick) is the one whose goods are listed, and a category code typed and left picks it in the list.
     <Fact>
     Public Sub UnitPricingListsTheGoodsOfTheCategoryPickedOrTyped()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Insert Into GoodCategory (CatCode, CatName, CatType) Values (9333, N'لوازم يدكي', 1)" &
-                                   " Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Values (N'9333', N'فيلتر روغن', N'عدد', 9333)")
-               End Sub)
         InvSaleJobsTests.DetailGroup("9333", "همكاران")
+        InvSaleJobsTests.Category("9333", "لوازم يدكي")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, InvAcc.frmGood)
+            G.cmbCatCode.SelectedValue = 9333
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = "9333"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G.GoodName.Text = "فيلتر روغن" : G._dcmCountunit_1.Text = "عدد"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit

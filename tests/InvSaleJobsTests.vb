@@ -106,9 +106,9 @@ Public Class InvSaleJobsTests
     Public Sub ServiceOfAServicesCategoryIsSavedAndOtherSystemsCodesAreRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From Good Where GoodCode = N'S9171' Delete From GoodCategory Where CatCode = 9171" &
-                                   " Insert Into GoodCategory (CatCode, CatName, CatType) Values (9171, N'خدمات فني', 3)")
+                   SQLLib.ExecuteX("Delete From Good Where GoodCode = N'S9171' Delete From GoodCategory Where CatCode = 9171")
                End Sub)
+        Category("9171", "خدمات فني", "خدمات")
         MainTests.FromRibbon("انبار", "معرفي خدمات",
                              Sub(F)
                                  Dim Code = C(F, "GoodCode")
@@ -278,6 +278,24 @@ Public Class InvSaleJobsTests
                                                                                                                          End Sub, Sub(Ex) Failed = Ex)))
         End Sub)
         If Failed IsNot Nothing Then Throw Failed
+    End Sub
+
+    ' A goods category typed into a new row of "معرفي طبقه" (its type picked from the type cell's list when Kind is given) and saved.
+    Friend Shared Sub Category(ByVal Code As String, ByVal Name As String, Optional ByVal Kind As String = Nothing)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim K = CType(F, InvAcc.frmCategory), G = K.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               K.cmdNew.PerformClick()
+                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, Code)
+                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
+                                               If Kind IsNot Nothing Then
+                                                   Assert.True(G.StartEditing(G.Rows - 1, 8))
+                                                   G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.Contains(Kind))
+                                                   Assert.True(G.FinishEditing())
+                                               End If
+                                           End Sub))
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() K.cmdSave.PerformClick()))
+        End Sub)
     End Sub
 
     ' Sets ("code name") typed into the blank row of "معرفي مجموعه ها": the code inserts the set, the name is kept as the user moves on to the new blank row.
@@ -499,6 +517,7 @@ Public Class InvSaleJobsTests
     Public Sub BranchDetailsAreBrowsedAndSaved()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' no screen adds the first branch (type 2, class 2): this one opens with its code and save disabled when none exists, 013's makes warehouses (type 1)
                    SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917" &
                                    " Insert Into Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SharePer, VisitorPer) Values (917, N'شعبه شرق', N'خيابان اول', 1001, 2, 0, 2, 1, 5, 2)")
                End Sub)

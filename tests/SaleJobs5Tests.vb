@@ -43,16 +43,23 @@ Public Class SaleJobs5Tests
     Public Sub AccountDefinitionRenamesThenDeletesADetailAccountAndItsTotal()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 118501 Delete From A_TotalAccIdent Where TotalAccCode = 1185" &
-                                   " Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Values (1185, N'پيش پرداخت ماليات', 11, 0)" &
-                                   " Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (118501, N'ماليات تكليفي', 1185)")
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 118501 Delete From A_TotalAccIdent Where TotalAccCode = 1185")
                End Sub)
         MainTests.FromRibbon("فروش", "فرم معرفي حسابها",
                              Sub(F)
                                  Dim D = CType(F, Sale.frmAccDefinition)
                                  Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty)
+                                 ' the total (under the first subgroup, 11) and its detail account added first, on the screen's own dialogs
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                                       T.txtTotalAccCode.Text = "1185" : T.txtTotalAccDesc.Text = "پيش پرداخت ماليات"
+                                                                                                                       T.cmdSave.PerformClick()
+                                                                                                                   End Sub))
                                  Dim TotalRow = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).FirstOrDefault(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = "1185")
                                  D.fgAccTotal.Select(TotalRow(), 0)
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                                     A.txtAstAccCode.Text = "118501" : A.txtAstAccDesc.Text = "ماليات تكليفي"
+                                                                                                                     A.cmdSave.PerformClick()
+                                                                                                                 End Sub))
                                  Assert.Equal("118501", D.fgAccDetails.get_TextMatrix(1, 0))
                                  D.fgAccDetails.Select(1, 0)
                                  Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdUpdate_3.PerformClick(), Sub(A)
