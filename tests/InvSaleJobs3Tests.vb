@@ -38,23 +38,19 @@ Public Class InvSaleJobs3Tests
     End Function
 
     ' Save-as of a receipt (frmGoodInOutSaveAs): the lines on screen are saved under the new number chosen in the dialog,
-    ' beside the receipt they were loaded from.
+    ' beside the receipt they were loaded from (entered on the receipt screen).
     <Fact>
     Public Sub ReceiptSavedAsANewNumberKeepsItsLines()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   For Each No In {9191, 9192}
-                       SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
-                   Next
-                   SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9191, 101, 20100, N'1405/01/11')")
-                   SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9191, 1, N'1002', 7 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9191")
-                   SQLLib.ExecuteX("I_spDRInsert " & TestDb.Scalar("Select idRD From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9191"))
+                   SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9192")
                End Sub)
+        Dim RNo = AssetJobs4Tests.Voucher("رسيد انبار", "1002", "7", "")
         Dim Saved As List(Of String) = Nothing
         MainTests.FromRibbon("حسابداري انبار", "رسيد انبار",
                              Sub(F)
                                  Dim G = CType(F, InvAcc.frmGoodInOut)
-                                 G.mseRDNo.Text = "9191"
+                                 G.mseRDNo.Text = RNo
                                  Dialogs.Answering(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter)))
                                  Dim Errs As New List(Of String)
                                  Dim Boxes = Dialogs.Answering(Of Form)(Sub() G.TlbSaveAs.PerformClick(),
@@ -71,9 +67,9 @@ Public Class InvSaleJobs3Tests
                              End Sub)
         Assert.Empty(Saved)
         Assert.Equal({"1002 7"}, Rows("Select GoodCode, Amount From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9192"))
-        Assert.Equal({"1002 7"}, Rows("Select GoodCode, Amount From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9191"))
+        Assert.Equal({"1002 7"}, Rows("Select GoodCode, Amount From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & RNo))
         Ui.Run(Sub()
-                   For Each No In {9191, 9192}
+                   For Each No In {CInt(RNo), 9192}
                        SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
                    Next
                End Sub)

@@ -643,12 +643,10 @@ Public Class InvSaleJobsTests
     <Fact>
     Public Sub StockDifferencesListTheGoodsWhoseStockDiffersFromTheirLines()
         Dim InOut As Double
+        AssetJobs4Tests.Voucher("رسيد انبار", "1002", "3", "")
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Dim Y = Pub1.objYear.Financyear
-                   SQLLib.ExecuteX("Delete From GoodRecDlv Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178 Delete From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9178, 101, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, FinancYear, 1, 9178, 1, N'1002', 3 From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178")
                    SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
                    ' 7 more kept than the lines give: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
