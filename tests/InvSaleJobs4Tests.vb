@@ -61,26 +61,42 @@ Public Class InvSaleJobs4Tests
     ' double-click on a location and saved keeps it, and the location's stock shows the amount.
     <Fact>
     Public Sub ReceiptLinePlacedAtALocationIsSavedAndCountsInItsStock()
-        Dim Y As String = Nothing
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   Y = Pub1.objYear.Financyear
-                   SQLLib.ExecuteX("Delete From GoodRecDlv Where GoodCode = N'Z9411' Delete From GoodRecDlvH Where RDType = 1 And InvCode = 1 And RDNo = 9411" &
-                                   " Delete From I_Location Where LcnCode In (N'L9411', N'L9412') Delete From Good Where GoodCode = N'Z9411'" &
-                                   " Insert Into Good (GoodCode, GoodName) Values (N'Z9411', N'كالاي مكان')" &
-                                   " Insert Into I_Location (LcnCode, LcnName, InvCode) Values (N'L9411', N'قفسه يك', 1)" &
-                                   " Insert Into I_Location (LcnCode, LcnName, InvCode) Values (N'L9412', N'قفسه دو', 1)" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9411, 1, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'" & Y & "', 1, 9411, 1, N'Z9411', 5 From GoodRecDlvH Where RDType = 1 And InvCode = 1 And RDNo = 9411" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'" & Y & "', 1, 9411, 2, N'Z9411', 3 From GoodRecDlvH Where RDType = 1 And InvCode = 1 And RDNo = 9411")
-               End Sub)
+        ' the good on "معرفي كالا", two locations of warehouse 1 under its node of the locations tree, the receipt of two lines on "رسيد انبار"
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, InvAcc.frmGood)
+            G.cmbCatCode.SelectedValue = 1
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = "Z9411"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G.GoodName.Text = "كالاي مكان" : G._dcmCountunit_1.Text = "عدد"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+        Dim Failed As Exception = Nothing, Names As New Queue(Of String())({({"L9411", "قفسه يك"}), ({"L9412", "قفسه دو"})})
+        MainTests.FromRibbon("حسابداري انبار", "تعیین استقرار کالا در انبار", Sub(F)
+            Dim T = CType(F, InvAcc.frmLocationTree)
+            Assert.Empty(Dialogs.Answering(Of InvAcc.frmModLcn)(Sub()
+                                                                    For I = 1 To 2
+                                                                        InvAccJobs2Tests.Clicked(T.TreeView1, T.TreeView1.Nodes(0), MouseButtons.Right)
+                                                                        T.pop_new.PerformClick()
+                                                                    Next
+                                                                End Sub, Sub(E)
+                                                                             Dim N = Names.Dequeue()
+                                                                             InvAccJobs2Tests.WhenActive(E, Sub()
+                                                                                                                E.LcnCode.Text = N(0) : E.LcnName.Text = N(1)
+                                                                                                                InvAccJobs2Tests.Pressed(E.cmdOk)
+                                                                                                            End Sub, Sub(Ex) Failed = Ex)
+                                                                         End Sub))
+        End Sub)
+        If Failed IsNot Nothing Then Throw Failed
+        Dim RNo = AssetJobs4Tests.Voucher("رسيد انبار", "Z9411", "5", "", "Z9411", "3", "")
         Dim Lines As String() = Nothing, Saved As List(Of String) = Nothing
         MainTests.FromRibbon("انبار", "مدیریت مکان های کالا ...",
                              Sub(F)
                                  Dim L As Object = F
                                  L._opnLoadType_1.Checked = True : L._opnRDType_0.Checked = True
                                  L.txtInvCode.Text = "1" : CType(Members.Field(F, "_RadBatchSel"), DevExpress.XtraEditors.RadioGroup).SelectedIndex = 1
-                                 L.txtRDNo.Text = "9411"
+                                 L.txtRDNo.Text = RNo
                                  Members.Invoke(L.txtRDNo, "OnValidating", New System.ComponentModel.CancelEventArgs)
                                  Assert.Empty(Dialogs.Answering(Sub() L.cmdAction(2).PerformClick()))
                                  Dim G = CType(Members.Field(F, "_flxGoodList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic), N = CType(Members.Field(F, "_flxLocationList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
