@@ -144,17 +144,23 @@ Public Class InvSaleJobs5Tests
     Public Sub FormulaSourceIsDeletedWithTheDeleteKey()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From I_GoodSource Where ID = 9179 Insert Into I_GoodSource (ID, description, PreparWeek, cof) Values (9179, N'منبع حذفي', 2, 1)")
+                   SQLLib.ExecuteX("Delete From I_GoodSource Where description = N'منبع حذفي'")
                End Sub)
+        Dim Id = ""
         MainTests.FromRibbon("انبار", "تغييرات در فرمول",
                              Sub(F)
                                  Dim G = C(F, "fg_I_GoodSource")
-                                 Dim Ids = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(R) CStr(G.get_TextMatrix(R, 6))).ToList
-                                 G.Select(Ids().IndexOf("9179") + 1, 1)
+                                 ' the source typed into the blank row and saved first
+                                 Dim R As Integer = G.Rows - 1
+                                 BuyConfigJobsTests.Typed(G, R, 1, "منبع حذفي") : BuyConfigJobsTests.Typed(G, R, 2, "2") : BuyConfigJobsTests.Typed(G, R, 4, "1")
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Id = CStr(G.get_TextMatrix(R, 6))
+                                 Dim Ids = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(K) CStr(G.get_TextMatrix(K, 6))).ToList
+                                 G.Select(Ids().IndexOf(Id) + 1, 1)
                                  Assert.Equal({"اين سطر حذف شود؟  "}, InvSaleJobsTests.Confirming(Sub() Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))))
-                                 Assert.DoesNotContain("9179", Ids())
+                                 Assert.DoesNotContain(Id, Ids())
                              End Sub)
-        Assert.Empty(InvSaleJobs4Tests.Rows("Select ID From I_GoodSource Where ID = 9179"))
+        Assert.Empty(InvSaleJobs4Tests.Rows("Select ID From I_GoodSource Where ID = " & Id))
     End Sub
 
     ' Batches (frmBatch): a batch found by its good and number is deleted once confirmed; the barcode panel lists the goods
