@@ -313,6 +313,31 @@ Public Class InvSaleJobsTests
                              End Sub)
     End Sub
 
+    ' Persons ("code name position [date]") of customer Company typed into the blank row of the persons' window (the persons button of
+    ' 012's "سهامداران"; 006's customer screen hides its own): the code inserts the person, the rest is kept as the user moves on to the new blank row.
+    Friend Shared Sub CompanyPersons(ByVal Company As String, ByVal ParamArray Persons As String())
+        MaliJobsTests.FromRibbon("سهامداران",
+                             Sub(F As Object)
+                                 F.cmdPersonel.PerformClick()
+                                 Dim P As Object = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmCompanyPersonels")
+                                 Try
+                                     P.txtCompanyCode.Text = Company
+                                     Dim G As Object = Members.Field(P, "_vsfCompanyPersonels")
+                                     For Each S In Persons
+                                         Dim V = S.Split(" "c), R As Integer = G.Rows - 1
+                                         Assert.Empty(Dialogs.Answering(Sub()
+                                                                            For K = 0 To V.Length - 1
+                                                                                Typed(G, R, K + 1, V(K))
+                                                                            Next
+                                                                            G.Select(G.Rows - 1, 1)
+                                                                        End Sub))
+                                     Next
+                                 Finally
+                                     P.Close()
+                                 End Try
+                             End Sub)
+    End Sub
+
     ' Supply sources (frmFormula): two rows typed into the blank row are inserted with the next IDs; a changed factor is updated.
     <Fact>
     Public Sub FormulaSourcesAreInsertedThenUpdated()
@@ -362,10 +387,10 @@ Public Class InvSaleJobsTests
     Public Sub PersonJoinsTheChosenSetAndAnUnknownCodeIsRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918" &
-                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (918, N'مجموعه جنوب')" &
-                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, [Date], Credit) Values (9181, 9201, N'كريمي', N'خريدار', N'1405/01/10', 1)")
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918")
                End Sub)
+        CompanySets("918 مجموعه جنوب")
+        CompanyPersons("9201", "9181 كريمي خريدار 1405/01/10")
         Opened("فروش", "تخصيص پرسنل به مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels

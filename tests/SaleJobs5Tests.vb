@@ -110,12 +110,21 @@ Public Class SaleJobs5Tests
     Public Sub MemberPickedInASetLeavesIt()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985" &
-                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (985, N'مجموعه مركز')" &
-                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9853, 9201, N'رحيمي', N'خريدار', 985)" &
-                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9854, 9201, N'نادري', N'انباردار', 985)")
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985")
                End Sub)
+        InvSaleJobsTests.CompanySets("985 مجموعه مركز")
+        InvSaleJobsTests.CompanyPersons("9201", "9853 رحيمي خريدار", "9854 نادري انباردار")
         Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).Where(Function(X) X <> "").ToArray
+        ' both join the set, typed by code into its list
+        MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
+                                 P.dbcSets.SelectedValue = 985
+                                 P.cmdRetrieve.PerformClick()
+                                 For Each Code In {"9853", "9854"}
+                                     Assert.Empty(Dialogs.Answering(Sub() BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, Code)))
+                                 Next
+                             End Sub)
         MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
