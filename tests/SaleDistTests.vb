@@ -105,10 +105,20 @@ Public Class SaleDistTests
     <Fact>
     Public Sub TotalsShowTheTrialBalanceOfTheListedPeriod()
         Invoices()
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_AccDocItems Where FinancYear = N'" & Pub1.objYear.Financyear & "' And TempDocNo = 9201 Delete From A_AccDocuments Where FinancYear = N'" & Pub1.objYear.Financyear & "' And TempDocNo = 9201" &
-                                     " Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'" & Pub1.objYear.Financyear & "', 9201, N'توزيع', " & DateConvert.DtoN("1405/09/05") & ", N'1405/09/05', 1, 1)" &
-                                     " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DebtPrice, CredPrice) Values (N'" & Pub1.objYear.Financyear & "', 9201, 11101, 500, 0)" &
-                                     " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DebtPrice, CredPrice) Values (N'" & Pub1.objYear.Financyear & "', 9201, 61101, 0, 500)"))
+        ' the voucher typed on 012's "صدور سند" (detail 1001 of the class allowed on 014)
+        FreshDbJobs2Tests.WarehousesAllowed()
+        MaliJobsTests.FromRibbon("صدور سند", Sub(F)
+            Dim A = CType(F, Mali.frmAccDocuments)
+            A.TempDocNo.Text = "جديد"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(A.TempDocNo, "OnKeyDown", New KeyEventArgs(Keys.Return))))
+            A.SemiDocDate.Text = "1405/09/05" : Members.Invoke(A.SemiDocDate, "OnLeave", EventArgs.Empty)
+            A.DocDesc.Text = "توزيع"
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               BuyConfigJobsTests.Typed(A.fgList, 1, 2, "11101") : BuyConfigJobsTests.Typed(A.fgList, 1, 1, "1001") : BuyConfigJobsTests.Typed(A.fgList, 1, 3, "توزيع") : BuyConfigJobsTests.Typed(A.fgList, 1, 4, "500")
+                                               BuyConfigJobsTests.Typed(A.fgList, 2, 2, "61101") : BuyConfigJobsTests.Typed(A.fgList, 2, 1, "1001") : BuyConfigJobsTests.Typed(A.fgList, 2, 5, "500")
+                                           End Sub))
+            Assert.Equal({".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() A.cmdSave.PerformClick()))
+        End Sub)
         MainTests.FromRibbon("فروش", "توزیع کالا",
                              Sub(F)
                                  Dim D = CType(F, Sale.frmDist)
