@@ -168,10 +168,25 @@ Public Class InvSaleJobs5Tests
     <Fact>
     Public Sub BatchIsDeletedAndTheBarcodePanelListsTheGroupsGoods()
         Dim Gid = Clothes()
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'" &
-                                   " Insert Into GoodPicture (GoodCode, PicData) Values (N'QZM1A6380120260001', 0x89504E47)")
-               End Sub)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'"))
+        ' the good's picture loaded from a file on "معرفي كالا", the good picked in its category's list
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "i17-good.JPG")
+        Using B As New Bitmap(60, 30)
+            B.Save(Pic, Imaging.ImageFormat.Jpeg)
+        End Using
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            G.cmbCatCode.SelectedValue = 9179
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            If Not G.chkBound.Checked Then Members.Invoke(G.chkBound, "OnClick", EventArgs.Empty)
+            G.VGood.FocusedRowHandle = G.VGood.LocateByValue("GoodCode", "QZM1A6380120260001")
+            Assert.Equal("QZM1A6380120260001", G.GoodCode.Text)
+            G.SSTab1.SelectedTab = G.TabFee
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() G.CmdAddPic.PerformClick(), Sub(D)
+                                                                                     CType(SalaryJobsTests.Own(G.CommonDialog1Open, "fileNameComboBox"), Control).Text = Pic
+                                                                                     CType(SalaryJobsTests.Own(G.CommonDialog1Open, "openSaveButton"), Button).PerformClick()
+                                                                                 End Sub))
+        End Sub)
         MainTests.FromRibbon("انبار", "تعريف سري ساخت",
                              Sub(F)
                                  ' the batch entered on the screen first
