@@ -130,29 +130,37 @@ Public Class InvSaleJobsTests
     ' narrowed to a type and to unpriced lines; a start after the end is refused.
     <Fact>
     Public Sub EstimateReportListsTheUnpricedReceiptLinesOfTheDates()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo In (9171, 9172) Delete From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo In (9171, 9172)" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9171, 101, " & DateConvert.DtoN("1405/05/03") & ", N'1405/05/03')" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9172, 101, " & DateConvert.DtoN("1405/05/04") & ", N'1405/05/04')" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee) Select idRD, 1, N'1405', 1, RDNo, 1, N'1001', 4, NULL From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo In (9171, 9172)" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee) Select idRD, 1, N'1405', 1, RDNo, 2, N'1002', 6, 1500 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo = 9171")
-               End Sub)
+        ' two receipts entered on 013's "رسيد انبار" dated 1405/05/03 (1001 and 1002) and 1405/05/04 (1001), unpriced
+        Dim No As New List(Of String)
+        For Each Receipt In {({"1405/05/03", "1001", "4", "", "1002", "6", ""}), ({"1405/05/04", "1001", "4", ""})}
+            MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+                Dim R = CType(F, InvAcc.frmGoodInOut)
+                AssetJobsTests.Shown(Sub() R.cmdNew.PerformClick())
+                R.mseStrDate.Text = Receipt(0)
+                For I = 1 To Receipt.Length - 1
+                    If Receipt(I) <> "" Then BuyConfigJobsTests.Typed(R.vsfGoodList, (I - 1) \ 3 + 1, {5, 13, 15}((I - 1) Mod 3), Receipt(I))
+                Next
+                Assert.Empty(AssetJobsTests.Shown(Sub() R.cmdSave.PerformClick()))
+                No.Add(R.mseRDNo.Text.Trim)
+            End Sub)
+        Next
+        ' the 1002 line priced at 1500 as its purchase invoice prices it (no typed price is kept for this receipt type)
+        Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 1500 Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & No(0) & " And GoodCode = N'1002'"))
         MainTests.FromRibbon("انبار", "برآورد رسيدها",
                              Sub(F)
                                  Dim G = C(F, "fgList")
                                  Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.TextMatrix(R, 3) & " " & G.TextMatrix(R, 6) & " " & G.TextMatrix(R, 7)).ToArray
-                                 C(F, "RDNo").Text = "9171" : C(F, "toRDNo").Text = "9172"
+                                 C(F, "RDNo").Text = No(0) : C(F, "toRDNo").Text = No(1)
                                  C(F, "FromDate").Text = "1405/05/04" : C(F, "ToDate").Text = "1405/05/03"
                                  Assert.Equal({"تاريخ ابتدا نبايد بزرگتر از تاريخ انتها باشد"}, Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
                                  C(F, "FromDate").Text = "1405/05/01" : C(F, "ToDate").Text = "1405/05/31"
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
-                                 Assert.Equal({"9171 مهره فولادي 6", "9171 پيچ فولادي 4", "9172 پيچ فولادي 4"}, Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
+                                 Assert.Equal({No(0) & " مهره فولادي 6", No(0) & " پيچ فولادي 4", No(1) & " پيچ فولادي 4"}.OrderBy(Function(S) S, StringComparer.Ordinal), Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
                                  C(F, "chkRecDlvType").Checked = True
                                  C(F, "RecDlvType").SelectedIndex = 0
                                  C(F, "_optPriceType_1").Checked = True
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
-                                 Assert.Equal({"9171 پيچ فولادي 4", "9172 پيچ فولادي 4"}, Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
+                                 Assert.Equal({No(0) & " پيچ فولادي 4", No(1) & " پيچ فولادي 4"}.OrderBy(Function(S) S, StringComparer.Ordinal), Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
                              End Sub)
     End Sub
 
