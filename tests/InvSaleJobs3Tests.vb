@@ -80,16 +80,41 @@ Public Class InvSaleJobs3Tests
     Public Sub ReceiptTakesItsItemsFromAnAccountingDocument()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9193 Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9193" &
-                                   " Delete From A_DetailAccIdent Where DetailAccCode In (9193, 9194) Delete From RecPayType Where RPID = 9193" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9193, N'مشتري اول', 3)" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9194, N'مشتري دوم', 3)" &
-                                   " Insert Into RecPayType (RPID, RPCode, RPDsc, AstCode) Values (9193, 1, N'وصول از سند', 11301)" &
-                                   " Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9193, N'مطالبات', 20100, N'1405/01/11')" &
-                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, CredPrice, Amount) Values (N'1405', 9193, 11301, 9193, N'فاكتور 1', 120000, 120000)" &
-                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, CredPrice, Amount) Values (N'1405', 9193, 11301, 9194, N'فاكتور 2', 80000, 80000)" &
-                                   " Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, Amount) Values (N'1405', 9193, 11101, 0, N'صندوق', 200000, 200000)")
+                   SQLLib.ExecuteX("Delete From A_DetailAccIdent Where DetailAccCode In (9193, 9194) Delete From RecPayType Where RPID = 9193")
                End Sub)
+        ' the two customers (class 3) on the detail account screen, class 3 allowed on 11301 and the warehouses' on 11101 on 014's list,
+        ' source 9193 on 11301 on "معرفي منابع", and the voucher typed on 012's "صدور سند"
+        ZenriRiaJobs5Tests.Account(3, 9193, "مشتري اول") : ZenriRiaJobs5Tests.Account(3, 9194, "مشتري دوم")
+        FreshDbJobs2Tests.WarehousesAllowed()
+        AssetJobsTests.Screen("پيكربندي", "طبقات تفصيل مجاز حسابهاي معين", Sub(F)
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "vsfGoodList")
+            BuyConfigJobsTests.Typed(G, Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "11301" AndAlso G.get_TextMatrix(X, 3) = "3"), 5, "True")
+            Assert.Equal({"عمليات ثبت به درستي انجام شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
+        RPJobsTests.FromRibbon("معرفي منابع", 0, Sub(G)
+            Dim S = CType(G, RP.frmSUse)
+            If S.cmdIns.Text = "اضافه" Then S.cmdIns.PerformClick()
+            S.RPID.Text = "9193" : S.RPDsc.Text = "وصول از سند"
+            Assert.Empty(RPJobsTests.Accounted(S, "حسابهاي دريافتني تجاري"))
+            Assert.Empty(RPJobsTests.Shown(Sub() S.cmdSave.PerformClick()))
+        End Sub)
+        Dim Doc = ""
+        MaliJobsTests.FromRibbon("صدور سند", Sub(F)
+            Dim A = CType(F, Mali.frmAccDocuments)
+            A.TempDocNo.Text = "جديد"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(A.TempDocNo, "OnKeyDown", New KeyEventArgs(Keys.Return))))
+            A.SemiDocDate.Text = "1405/01/11" : Members.Invoke(A.SemiDocDate, "OnLeave", EventArgs.Empty)
+            A.DocDesc.Text = "مطالبات"
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               For Each L In {"1 11301 9193 فاكتور_1 5 120000", "2 11301 9194 فاكتور_2 5 80000", "3 11101 1001 صندوق 4 200000"}
+                                                   Dim V = L.Split(" "c), R = CInt(V(0))
+                                                   BuyConfigJobsTests.Typed(A.fgList, R, 2, V(1)) : BuyConfigJobsTests.Typed(A.fgList, R, 1, V(2)) : BuyConfigJobsTests.Typed(A.fgList, R, 3, V(3).Replace("_", " "))
+                                                   BuyConfigJobsTests.Typed(A.fgList, R, CInt(V(4)), V(5)) : BuyConfigJobsTests.Typed(A.fgList, R, 11, V(5))
+                                               Next
+                                           End Sub))
+            Assert.Equal({".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() A.cmdSave.PerformClick()))
+            Doc = A.TempDocNo.Text
+        End Sub)
         FromRibbon("دريافت و پرداخت", "دريافت نقدي",
                              Sub(G)
                                  Dim F = CType(G, RP.frmRecPay_new)
@@ -98,7 +123,7 @@ Public Class InvSaleJobs3Tests
                                      Sub(D)
                                          Dim Acc = C(D, "CmbAstCode")
                                          Acc.SelectedIndex = CType(Acc.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CStr(R("AstAccCode")) = "11301")
-                                         C(D, "TxtDocNo").Text = "9193"
+                                         C(D, "TxtDocNo").Text = Doc
                                          Assert.Empty(Dialogs.Answering(Sub() C(D, "cmdRet").PerformClick()))
                                          Dim Found = C(D, "fgList")
                                          Listed = Enumerable.Range(1, Found.Rows - 1).Select(Function(R) CStr(Found(R, 8) & " " & Val(Found(R, 9)) & " " & Found(R, 13))).ToArray
