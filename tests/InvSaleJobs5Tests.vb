@@ -144,17 +144,23 @@ Public Class InvSaleJobs5Tests
     Public Sub FormulaSourceIsDeletedWithTheDeleteKey()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From I_GoodSource Where ID = 9179 Insert Into I_GoodSource (ID, description, PreparWeek, cof) Values (9179, N'منبع حذفي', 2, 1)")
+                   SQLLib.ExecuteX("Delete From I_GoodSource Where description = N'منبع حذفي'")
                End Sub)
+        Dim Id = ""
         MainTests.FromRibbon("انبار", "تغييرات در فرمول",
                              Sub(F)
                                  Dim G = C(F, "fg_I_GoodSource")
-                                 Dim Ids = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(R) CStr(G.get_TextMatrix(R, 6))).ToList
-                                 G.Select(Ids().IndexOf("9179") + 1, 1)
+                                 ' the source typed into the blank row and saved first
+                                 Dim R As Integer = G.Rows - 1
+                                 BuyConfigJobsTests.Typed(G, R, 1, "منبع حذفي") : BuyConfigJobsTests.Typed(G, R, 2, "2") : BuyConfigJobsTests.Typed(G, R, 4, "1")
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 Id = CStr(G.get_TextMatrix(R, 6))
+                                 Dim Ids = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(K) CStr(G.get_TextMatrix(K, 6))).ToList
+                                 G.Select(Ids().IndexOf(Id) + 1, 1)
                                  Assert.Equal({"اين سطر حذف شود؟  "}, InvSaleJobsTests.Confirming(Sub() Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))))
-                                 Assert.DoesNotContain("9179", Ids())
+                                 Assert.DoesNotContain(Id, Ids())
                              End Sub)
-        Assert.Empty(InvSaleJobs4Tests.Rows("Select ID From I_GoodSource Where ID = 9179"))
+        Assert.Empty(InvSaleJobs4Tests.Rows("Select ID From I_GoodSource Where ID = " & Id))
     End Sub
 
     ' Batches (frmBatch): a batch found by its good and number is deleted once confirmed; the barcode panel lists the goods
@@ -162,13 +168,32 @@ Public Class InvSaleJobs5Tests
     <Fact>
     Public Sub BatchIsDeletedAndTheBarcodePanelListsTheGroupsGoods()
         Dim Gid = Clothes()
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'" &
-                                   " Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc) Values (N'" & Pub1.objYear.Financyear & "', N'QZM1A6380120260001', 9179, N'سري پاييز')" &
-                                   " Insert Into GoodPicture (GoodCode, PicData) Values (N'QZM1A6380120260001', 0x89504E47)")
-               End Sub)
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'"))
+        ' the good's picture loaded from a file on "معرفي كالا", the good picked in its category's list
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "i17-good.JPG")
+        Using B As New Bitmap(60, 30)
+            B.Save(Pic, Imaging.ImageFormat.Jpeg)
+        End Using
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            G.cmbCatCode.SelectedValue = 9179
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            If Not G.chkBound.Checked Then Members.Invoke(G.chkBound, "OnClick", EventArgs.Empty)
+            G.VGood.FocusedRowHandle = G.VGood.LocateByValue("GoodCode", "QZM1A6380120260001")
+            Assert.Equal("QZM1A6380120260001", G.GoodCode.Text)
+            G.SSTab1.SelectedTab = G.TabFee
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() G.CmdAddPic.PerformClick(), Sub(D)
+                                                                                     CType(SalaryJobsTests.Own(G.CommonDialog1Open, "fileNameComboBox"), Control).Text = Pic
+                                                                                     CType(SalaryJobsTests.Own(G.CommonDialog1Open, "openSaveButton"), Button).PerformClick()
+                                                                                 End Sub))
+        End Sub)
         MainTests.FromRibbon("انبار", "تعريف سري ساخت",
                              Sub(F)
+                                 ' the batch entered on the screen first
+                                 C(F, "GoodCode").Text = "QZM1A6380120260001" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
+                                 C(F, "BatchNo").Text = "9179" : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
+                                 C(F, "BatchDsc").Text = "سري پاييز"
+                                 Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C(F, "cmdSave").PerformClick()))
                                  C(F, "GoodCode").Text = "QZM1A6380120260001" : Members.Invoke(C(F, "GoodCode"), "OnLeave", EventArgs.Empty)
                                  C(F, "BatchNo").Text = "9179" : Members.Invoke(C(F, "BatchNo"), "OnLeave", EventArgs.Empty)
                                  Assert.Equal("سري پاييز", C(F, "BatchDsc").Text)

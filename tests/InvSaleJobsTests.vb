@@ -39,6 +39,7 @@ Public Class InvSaleJobsTests
     Public Sub SalesRequestIsSavedWithTheCreditTermsOfTheCircularInForce()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' 008's circular screens (frmCircular) list only goods of category 11: the circulars of goods 1001, 1002 (category 1) go in by SQL
                    SQLLib.ExecuteX("Delete From GoodRDBase Where TypeNo = 1805 And RDBaseNo In (Select RDBaseNo From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171)" &
                                    " Delete From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9171" &
                                    " Delete From GoodCredit Where AId In (Select AId From GoodCreditH Where Aref = N'I17')  Delete From GoodCreditH Where Aref = N'I17'" &
@@ -105,9 +106,9 @@ Public Class InvSaleJobsTests
     Public Sub ServiceOfAServicesCategoryIsSavedAndOtherSystemsCodesAreRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From Good Where GoodCode = N'S9171' Delete From GoodCategory Where CatCode = 9171" &
-                                   " Insert Into GoodCategory (CatCode, CatName, CatType) Values (9171, N'خدمات فني', 3)")
+                   SQLLib.ExecuteX("Delete From Good Where GoodCode = N'S9171' Delete From GoodCategory Where CatCode = 9171")
                End Sub)
+        Category("9171", "خدمات فني", "خدمات")
         MainTests.FromRibbon("انبار", "معرفي خدمات",
                              Sub(F)
                                  Dim Code = C(F, "GoodCode")
@@ -129,29 +130,37 @@ Public Class InvSaleJobsTests
     ' narrowed to a type and to unpriced lines; a start after the end is refused.
     <Fact>
     Public Sub EstimateReportListsTheUnpricedReceiptLinesOfTheDates()
-        Ui.Run(Sub()
-                   TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo In (9171, 9172) Delete From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo In (9171, 9172)" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9171, 101, " & DateConvert.DtoN("1405/05/03") & ", N'1405/05/03')" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9172, 101, " & DateConvert.DtoN("1405/05/04") & ", N'1405/05/04')" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee) Select idRD, 1, N'1405', 1, RDNo, 1, N'1001', 4, NULL From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo In (9171, 9172)" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee) Select idRD, 1, N'1405', 1, RDNo, 2, N'1002', 6, 1500 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo = 9171")
-               End Sub)
+        ' two receipts entered on 013's "رسيد انبار" dated 1405/05/03 (1001 and 1002) and 1405/05/04 (1001), unpriced
+        Dim No As New List(Of String)
+        For Each Receipt In {({"1405/05/03", "1001", "4", "", "1002", "6", ""}), ({"1405/05/04", "1001", "4", ""})}
+            MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+                Dim R = CType(F, InvAcc.frmGoodInOut)
+                AssetJobsTests.Shown(Sub() R.cmdNew.PerformClick())
+                R.mseStrDate.Text = Receipt(0)
+                For I = 1 To Receipt.Length - 1
+                    If Receipt(I) <> "" Then BuyConfigJobsTests.Typed(R.vsfGoodList, (I - 1) \ 3 + 1, {5, 13, 15}((I - 1) Mod 3), Receipt(I))
+                Next
+                Assert.Empty(AssetJobsTests.Shown(Sub() R.cmdSave.PerformClick()))
+                No.Add(R.mseRDNo.Text.Trim)
+            End Sub)
+        Next
+        ' the 1002 line priced at 1500 as its purchase invoice prices it (no typed price is kept for this receipt type)
+        Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 1500 Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & No(0) & " And GoodCode = N'1002'"))
         MainTests.FromRibbon("انبار", "برآورد رسيدها",
                              Sub(F)
                                  Dim G = C(F, "fgList")
                                  Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.TextMatrix(R, 3) & " " & G.TextMatrix(R, 6) & " " & G.TextMatrix(R, 7)).ToArray
-                                 C(F, "RDNo").Text = "9171" : C(F, "toRDNo").Text = "9172"
+                                 C(F, "RDNo").Text = No(0) : C(F, "toRDNo").Text = No(1)
                                  C(F, "FromDate").Text = "1405/05/04" : C(F, "ToDate").Text = "1405/05/03"
                                  Assert.Equal({"تاريخ ابتدا نبايد بزرگتر از تاريخ انتها باشد"}, Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
                                  C(F, "FromDate").Text = "1405/05/01" : C(F, "ToDate").Text = "1405/05/31"
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
-                                 Assert.Equal({"9171 مهره فولادي 6", "9171 پيچ فولادي 4", "9172 پيچ فولادي 4"}, Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
+                                 Assert.Equal({No(0) & " مهره فولادي 6", No(0) & " پيچ فولادي 4", No(1) & " پيچ فولادي 4"}.OrderBy(Function(S) S, StringComparer.Ordinal), Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
                                  C(F, "chkRecDlvType").Checked = True
                                  C(F, "RecDlvType").SelectedIndex = 0
                                  C(F, "_optPriceType_1").Checked = True
                                  Assert.Empty(Dialogs.Answering(Sub() C(F, "cmdView").PerformClick()))
-                                 Assert.Equal({"9171 پيچ فولادي 4", "9172 پيچ فولادي 4"}, Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
+                                 Assert.Equal({No(0) & " پيچ فولادي 4", No(1) & " پيچ فولادي 4"}.OrderBy(Function(S) S, StringComparer.Ordinal), Listed().OrderBy(Function(S) S, StringComparer.Ordinal).ToArray)
                              End Sub)
     End Sub
 
@@ -262,6 +271,81 @@ Public Class InvSaleJobsTests
         Assert.True(G.FinishEditing())
     End Sub
 
+    ' A customers' group added under the root of 013's detail-group tree ("ساختار درختي طبقات تفصيل"), its code and name typed into the group's dialog.
+    Friend Shared Sub DetailGroup(ByVal Code As String, ByVal Name As String)
+        Dim Failed As Exception = Nothing
+        MainTests.FromRibbon("حسابداري انبار", "ساختار درختي طبقات تفصيل", Sub(F)
+            Dim T = CType(F, InvAcc.frmdetailGroup), Root = T.TreeView1.Nodes(0)
+            InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Left)
+            Assert.Empty(Dialogs.Answering(Of InvAcc.frmdetailGroupItem)(Sub()
+                                                                             InvAccJobs2Tests.Clicked(T.TreeView1, Root, MouseButtons.Right)
+                                                                             T.contextpop_new.PerformClick()
+                                                                         End Sub, Sub(E) InvAccJobs2Tests.WhenActive(E, Sub()
+                                                                                                                             E.groupCode.Text = Code : E.groupName.Text = Name
+                                                                                                                             InvAccJobs2Tests.Pressed(E.cmdOk)
+                                                                                                                         End Sub, Sub(Ex) Failed = Ex)))
+        End Sub)
+        If Failed IsNot Nothing Then Throw Failed
+    End Sub
+
+    ' A goods category typed into a new row of "معرفي طبقه" (its type picked from the type cell's list when Kind is given) and saved.
+    Friend Shared Sub Category(ByVal Code As String, ByVal Name As String, Optional ByVal Kind As String = Nothing)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim K = CType(F, InvAcc.frmCategory), G = K.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               K.cmdNew.PerformClick()
+                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, Code)
+                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
+                                               If Kind IsNot Nothing Then
+                                                   Assert.True(G.StartEditing(G.Rows - 1, 8))
+                                                   G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.Contains(Kind))
+                                                   Assert.True(G.FinishEditing())
+                                               End If
+                                           End Sub))
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() K.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
+    ' Sets ("code name") typed into the blank row of "معرفي مجموعه ها": the code inserts the set, the name is kept as the user moves on to the new blank row.
+    Friend Shared Sub CompanySets(ByVal ParamArray Sets As String())
+        MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
+                             Sub(F)
+                                 Dim G = CType(F, Sale.frmSetIntroduction).vsfCompanySets
+                                 For Each S In Sets
+                                     Dim R As Integer = G.Rows - 1
+                                     Assert.Empty(Dialogs.Answering(Sub()
+                                                                        Typed(G, R, 1, S.Split(" "c)(0)) : Typed(G, R, 2, S.Substring(S.IndexOf(" ") + 1))
+                                                                        G.Select(G.Rows - 1, 1)
+                                                                    End Sub))
+                                 Next
+                             End Sub)
+    End Sub
+
+    ' Persons ("code name position [date]") of customer Company typed into the blank row of the persons' window (the persons button of
+    ' 012's "سهامداران"; 006's customer screen hides its own): the code inserts the person, the rest is kept as the user moves on to the new blank row.
+    Friend Shared Sub CompanyPersons(ByVal Company As String, ByVal ParamArray Persons As String())
+        MaliJobsTests.FromRibbon("سهامداران",
+                             Sub(F As Object)
+                                 F.cmdPersonel.PerformClick()
+                                 Dim P As Object = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmCompanyPersonels")
+                                 Try
+                                     P.txtCompanyCode.Text = Company
+                                     Dim G As Object = Members.Field(P, "_vsfCompanyPersonels")
+                                     For Each S In Persons
+                                         Dim V = S.Split(" "c), R As Integer = G.Rows - 1
+                                         Assert.Empty(Dialogs.Answering(Sub()
+                                                                            For K = 0 To V.Length - 1
+                                                                                Typed(G, R, K + 1, V(K))
+                                                                            Next
+                                                                            G.Select(G.Rows - 1, 1)
+                                                                        End Sub))
+                                     Next
+                                 Finally
+                                     P.Close()
+                                 End Try
+                             End Sub)
+    End Sub
+
     ' Supply sources (frmFormula): two rows typed into the blank row are inserted with the next IDs; a changed factor is updated.
     <Fact>
     Public Sub FormulaSourcesAreInsertedThenUpdated()
@@ -311,10 +395,10 @@ Public Class InvSaleJobsTests
     Public Sub PersonJoinsTheChosenSetAndAnUnknownCodeIsRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918" &
-                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (918, N'مجموعه جنوب')" &
-                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, [Date], Credit) Values (9181, 9201, N'كريمي', N'خريدار', N'1405/01/10', 1)")
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918")
                End Sub)
+        CompanySets("918 مجموعه جنوب")
+        CompanyPersons("9201", "9181 كريمي خريدار 1405/01/10")
         Opened("فروش", "تخصيص پرسنل به مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
@@ -334,9 +418,9 @@ Public Class InvSaleJobsTests
     Public Sub UnitPriceListIsSavedOncePerGroupAndDate()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9175) Delete From A_detailGroup Where groupCode = 9175" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9175, N'عمده فروشان')")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9175) Delete From A_detailGroup Where groupCode = 9175")
                End Sub)
+        DetailGroup("9175", "عمده فروشان")
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
@@ -360,9 +444,9 @@ Public Class InvSaleJobsTests
     Public Sub GroupPriceOfAGoodIsSavedThenChanged()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9176) Delete From A_detailGroup Where groupCode = 9176" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9176, N'خرده فروشان')")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9176) Delete From A_detailGroup Where groupCode = 9176")
                End Sub)
+        DetailGroup("9176", "خرده فروشان")
         MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmdetailgroupGoodFee)
@@ -391,6 +475,7 @@ Public Class InvSaleJobsTests
         Dim Lines = "Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'1405' And H.InvCode = 1 And D.GoodCode = N'1001'"
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' a kept stock that differs from the lines: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = 999999 Where FinancYear = N'1405' And InvCode = 1 And GoodCode = N'1001'")
                End Sub)
         MainTests.FromRibbon("انبار", "اصلاح موجودي لحظه اي",
@@ -465,6 +550,7 @@ Public Class InvSaleJobsTests
     Public Sub BranchDetailsAreBrowsedAndSaved()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
+                   ' no screen adds the first branch (type 2, class 2): this one opens with its code and save disabled when none exists, 013's makes warehouses (type 1)
                    SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917" &
                                    " Insert Into Inventory (InvCode, InvName, Address, DetailCode, InvType, virtualFlag, InvClass, Stockflag, SharePer, VisitorPer) Values (917, N'شعبه شرق', N'خيابان اول', 1001, 2, 0, 2, 1, 5, 2)")
                End Sub)
@@ -590,13 +676,12 @@ Public Class InvSaleJobsTests
     <Fact>
     Public Sub StockDifferencesListTheGoodsWhoseStockDiffersFromTheirLines()
         Dim InOut As Double
+        AssetJobs4Tests.Voucher("رسيد انبار", "1002", "3", "")
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Dim Y = Pub1.objYear.Financyear
-                   SQLLib.ExecuteX("Delete From GoodRecDlv Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178 Delete From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'" & Y & "', 1, 9178, 101, " & Pub1.curDateN & ", N'" & Pub1.curDate & "')" &
-                                   " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, FinancYear, 1, 9178, 1, N'1002', 3 From GoodRecDlvH Where RDType = 1 And FinancYear = N'" & Y & "' And RDNo = 9178")
                    SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
+                   ' 7 more kept than the lines give: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
                    InOut = CDbl(TestDb.Scalar("Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'" & Pub1.objYear.Financyear & "' And H.InvCode = 1 And D.GoodCode = N'1002'"))
                End Sub)

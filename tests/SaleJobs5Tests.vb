@@ -9,9 +9,9 @@ Public Class SaleJobs5Tests
     Public Sub SavedPriceListIsFoundAmongTheListsAndDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9851) Delete From A_detailGroup Where groupCode = 9851" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9851, N'بنكداران')")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9851) Delete From A_detailGroup Where groupCode = 9851")
                End Sub)
+        InvSaleJobsTests.DetailGroup("9851", "بنكداران")
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit, L = P.flxDetail
@@ -43,16 +43,23 @@ Public Class SaleJobs5Tests
     Public Sub AccountDefinitionRenamesThenDeletesADetailAccountAndItsTotal()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 118501 Delete From A_TotalAccIdent Where TotalAccCode = 1185" &
-                                   " Insert Into A_TotalAccIdent (TotalAccCode, TotalAccDesc, SubGrpCode, AccNature) Values (1185, N'پيش پرداخت ماليات', 11, 0)" &
-                                   " Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (118501, N'ماليات تكليفي', 1185)")
+                   SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode = 118501 Delete From A_TotalAccIdent Where TotalAccCode = 1185")
                End Sub)
         MainTests.FromRibbon("فروش", "فرم معرفي حسابها",
                              Sub(F)
                                  Dim D = CType(F, Sale.frmAccDefinition)
                                  Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty)
+                                 ' the total (under the first subgroup, 11) and its detail account added first, on the screen's own dialogs
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                                       T.txtTotalAccCode.Text = "1185" : T.txtTotalAccDesc.Text = "پيش پرداخت ماليات"
+                                                                                                                       T.cmdSave.PerformClick()
+                                                                                                                   End Sub))
                                  Dim TotalRow = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).FirstOrDefault(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = "1185")
                                  D.fgAccTotal.Select(TotalRow(), 0)
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                                     A.txtAstAccCode.Text = "118501" : A.txtAstAccDesc.Text = "ماليات تكليفي"
+                                                                                                                     A.cmdSave.PerformClick()
+                                                                                                                 End Sub))
                                  Assert.Equal("118501", D.fgAccDetails.get_TextMatrix(1, 0))
                                  D.fgAccDetails.Select(1, 0)
                                  Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdUpdate_3.PerformClick(), Sub(A)
@@ -103,12 +110,21 @@ Public Class SaleJobs5Tests
     Public Sub MemberPickedInASetLeavesIt()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985" &
-                                   " Insert Into S_CompanySets (SetID, SetDesc) Values (985, N'مجموعه مركز')" &
-                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9853, 9201, N'رحيمي', N'خريدار', 985)" &
-                                   " Insert Into CompanyPersonels (PersonID, CompanyCode, LName, Position, SetID) Values (9854, 9201, N'نادري', N'انباردار', 985)")
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985")
                End Sub)
+        InvSaleJobsTests.CompanySets("985 مجموعه مركز")
+        InvSaleJobsTests.CompanyPersons("9201", "9853 رحيمي خريدار", "9854 نادري انباردار")
         Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).Where(Function(X) X <> "").ToArray
+        ' both join the set, typed by code into its list
+        MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
+                                 P.dbcSets.SelectedValue = 985
+                                 P.cmdRetrieve.PerformClick()
+                                 For Each Code In {"9853", "9854"}
+                                     Assert.Empty(Dialogs.Answering(Sub() BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, Code)))
+                                 Next
+                             End Sub)
         MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels
@@ -127,8 +143,9 @@ Public Class SaleJobs5Tests
     Public Sub SetPickedInTheGridIsDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (986, 987) Insert Into S_CompanySets (SetID, SetDesc) Values (986, N'مجموعه شرق') Insert Into S_CompanySets (SetID, SetDesc) Values (987, N'مجموعه غرب')")
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (986, 987)")
                End Sub)
+        InvSaleJobsTests.CompanySets("986 مجموعه شرق", "987 مجموعه غرب")
         MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmSetIntroduction), G = P.vsfCompanySets
@@ -147,14 +164,20 @@ Public Class SaleJobs5Tests
     Public Sub GroupPriceOfAGoodIsFoundThenDeleted()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9856) Delete From A_detailGroup Where groupCode = 9856" &
-                                   " Insert Into A_detailGroup (groupCode, groupName) Values (9856, N'داروخانه ها')" &
-                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1001', 0, N'', 3300 From A_detailGroup Where groupCode = 9856" &
-                                   " Insert Into G_DetailGroupGoodFee (groupId, GoodCode, ExecutivDate, strExecutivDate, Fee) Select groupId, N'1002', 0, N'', 4400 From A_detailGroup Where groupCode = 9856")
+                   SQLLib.ExecuteX("Delete From G_DetailGroupGoodFee Where groupId In (Select groupId From A_detailGroup Where groupCode = 9856) Delete From A_detailGroup Where groupCode = 9856")
                End Sub)
+        InvSaleJobsTests.DetailGroup("9856", "داروخانه ها")
         MainTests.FromRibbon("فروش", "معرفي قيمت محصول براي گروه مشتريان",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmdetailgroupGoodFee)
+                                 ' the group's two prices, each pair typed by its codes and saved
+                                 For Each G In {"1001 3300", "1002 4400"}
+                                     If P.cmdIns.Text = "اضافه" Then P.cmdIns.PerformClick()
+                                     P.Groupcode.Text = "9856" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                     P.GoodCode.Text = G.Split(" "c)(0) : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                                     P.Fee.Text = G.Split(" "c)(1) : Members.Invoke(P.Fee, "OnKeyPress", New KeyPressEventArgs("0"c))
+                                     Assert.Empty(Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 Next
                                  P.cmdIns.PerformClick()
                                  P.Groupcode.Text = "9856" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                  P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
