@@ -28,9 +28,10 @@ Public Class GoodInOutTests
         Return Boxes.Concat(Errs).ToList()
     End Function
 
-    ' A new voucher of warehouse 1 with lines (good, quantity), saved; returns the messages shown.
-    Private Shared Function SavedNew(ByVal G As frmGoodInOut, ByVal ParamArray Lines As String()) As List(Of String)
+    ' A new voucher of warehouse 1 (dated Day when given) with lines (good, quantity), saved; returns the messages shown.
+    Private Shared Function SavedNew(ByVal G As frmGoodInOut, ByVal Day As String, ByVal ParamArray Lines As String()) As List(Of String)
         Shown(Sub() G.cmdNew.PerformClick())
+        If Day <> "" Then G.mseStrDate.Text = Day
         Return Shown(Sub()
                          Assert.Equal("1", G.txtInvCode.Text)
                          For I = 0 To Lines.Length - 1 Step 2
@@ -39,6 +40,16 @@ Public Class GoodInOutTests
                          Next
                          G.cmdSave.PerformClick()
                      End Sub)
+    End Function
+
+    ' A new voucher on the ribbon's Button screen (رسيد انبار, حواله انبار) as SavedNew enters it, saved without a message; returns its number.
+    Friend Shared Function Entered(ByVal Button As String, ByVal Day As String, ByVal ParamArray Lines As String()) As Integer
+        Dim No = 0
+        Screen(Button, Sub(G)
+                           Assert.Empty(SavedNew(G, Day, Lines))
+                           No = CInt(G.mseRDNo.Text)
+                       End Sub)
+        Return No
     End Function
 
     Private Shared Function Stock(ByVal Good As String) As Double
@@ -71,14 +82,14 @@ Public Class GoodInOutTests
         Dim S1 = 0.0, S2 = 0.0
         Screen("رسيد انبار", Sub(G)
             S1 = Stock("1001") : S2 = Stock("1002")
-            Assert.Empty(SavedNew(G, "1001", "5", "1002", "3"))
+            Assert.Empty(SavedNew(G, "", "1001", "5", "1002", "3"))
             Assert.Equal("1001x5 1002x3", Lines(1, G.mseRDNo.Text))
         End Sub)
         Assert.Equal({S1 + 5, S2 + 3}, {Stock("1001"), Stock("1002")})
         Screen("حواله انبار", Sub(G)
-            Assert.Empty(SavedNew(G, "1001", "2"))
+            Assert.Empty(SavedNew(G, "", "1001", "2"))
             Assert.Equal("1001x2", Lines(2, G.mseRDNo.Text))
-            Assert.Contains("موجودي كالا براي اين تحويل كافي نيست", String.Join(" ", SavedNew(G, "1002", CStr(S2 + 4))))
+            Assert.Contains("موجودي كالا براي اين تحويل كافي نيست", String.Join(" ", SavedNew(G, "", "1002", CStr(S2 + 4))))
         End Sub)
         Assert.Equal({S1 + 3, S2 + 3}, {Stock("1001"), Stock("1002")})
     End Sub
@@ -87,17 +98,17 @@ Public Class GoodInOutTests
     Public Sub EditedReceiptRewritesItsLinesAndStockUnlessAnInvoiceWasIssuedOnIt()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From FactItem1 Where TypeNo = 1 And FinancYear = N'1405' And FactNo = 9201")
-        Seeded(1, 9201, "1001", 4)
+        Dim No = Entered("رسيد انبار", "", "1001", "4")
         Screen("رسيد انبار", Sub(G)
             Dim S = Stock("1001")
-            Loaded(G, 9201)
+            Loaded(G, No)
             Assert.Empty(Shown(Sub() G.TlbModify.PerformClick()))
             Typed(G, 1, 13, "7")
             Assert.Empty(Shown(Sub() G.cmdSave.PerformClick()))
-            Assert.Equal("1001x7", Lines(1, "9201"))
+            Assert.Equal("1001x7", Lines(1, CStr(No)))
             Assert.Equal(S + 3, Stock("1001"))
-            SQLLib.ExecuteX("Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, RD_UID) Select 1, N'1405', 9201, 1, GoodCode, Amount, RD_UID From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = 9201")
-            Loaded(G, 9201)
+            SQLLib.ExecuteX("Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, RD_UID) Select 1, N'1405', 9201, 1, GoodCode, Amount, RD_UID From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = " & No)
+            Loaded(G, No)
             Assert.Contains("براساس اين رسيد فاكتور به شماره: 9201 صادرشده است بنابراين قابل اصلاح نيست", Shown(Sub() G.TlbModify.PerformClick()))
         End Sub)
     End Sub

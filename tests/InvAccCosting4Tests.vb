@@ -72,12 +72,11 @@ Public Class InvAccCosting4Tests
     Public Sub InTransitDifferenceIsPostedAtTheYearsEnd()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9742, 97411)
-                   SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (1703, 1704, 2106, 2107)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1703, N'حواله انتقال', 3)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, BaseFlag, BaseTypeClass, BaseTypeNo) Values (1, 1704, N'رسيد انتقال', 3, 1, 2, 1703)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 2106, N'رسيد تعديل بين راهي', 7)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 2107, N'حواله تعديل بين راهي', 7)" &
-                                   " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (2, N'1405', 1, 97414, 1703, " & DateConvert.DtoN("1405/09/20") & ", N'1405/09/20')" &
+                   InvAccCostingTests.TypeEntered(2, 1703, "حواله انتقال", 3)
+                   InvAccCostingTests.TypeEntered(1, 1704, "رسيد انتقال", 3, 1703)
+                   InvAccCostingTests.TypeEntered(1, 2106, "رسيد تعديل بين راهي", 7)
+                   InvAccCostingTests.TypeEntered(2, 2107, "حواله تعديل بين راهي", 7)
+                   SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (2, N'1405', 1, 97414, 1703, " & DateConvert.DtoN("1405/09/20") & ", N'1405/09/20')" &
                                    " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, 2, N'1405', 1, 97414, N'9742-1', 3, 100, 300 From GoodRecDlvH Where RDType = 2 And RDNo = 97414" &
                                    " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 97414, 1704, " & DateConvert.DtoN("1405/09/21") & ", N'1405/09/21')" &
                                    " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price, idBaseRD) Select H.idRD, 1, N'1405', 1, 97414, N'9742-1', 1, 100, 100, D.RD_UID From GoodRecDlvH H, GoodRecDlv D Where H.RDType = 1 And H.RDNo = 97414 And D.RDType = 2 And D.RDNo = 97414")
@@ -158,9 +157,9 @@ Public Class InvAccCosting4Tests
     Public Sub PriceCircularAdjustsTheStockValueAndTheYearEndClearsWhatIsLeft()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9745, 97451)
-                   SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (1118, 1611) Delete From GoodPriceType Where PId = 9745 Delete From GoodPriceTypeH Where PId = 9745" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 1118, N'رسيد تعديل بخشنامه', 7)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 1611, N'تحويل تعديل بخشنامه', 7)" &
+                   InvAccCostingTests.TypeEntered(1, 1118, "رسيد تعديل بخشنامه", 7)
+                   InvAccCostingTests.TypeEntered(2, 1611, "تحويل تعديل بخشنامه", 7)
+                   SQLLib.ExecuteX("Delete From GoodPriceType Where PId = 9745 Delete From GoodPriceTypeH Where PId = 9745" &
                                    " Insert Into GoodPriceTypeH (PId, InDate, FromDate, ToDate, Pref) Values (9745, " & DateConvert.DtoN("1405/09/19") & ", " & DateConvert.DtoN("1405/09/20") & ", " & DateConvert.DtoN("1405/12/29") & ", N'آزمون')" &
                                    " Insert Into GoodPriceType (PId, GoodCode, Pfprice) Values (9745, N'9745-1', 120)" &
                                    " Update GoodRecDlv Set Fee = 10, Price = 30 Where RDType = 1 And RDNo = 97453" &

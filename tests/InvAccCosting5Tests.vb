@@ -9,11 +9,10 @@ Public Class InvAccCosting5Tests
     Private Shared Sub Purchase(ByVal Cat As Integer, ByVal FirstNo As Integer)
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(Cat, FirstNo)
-                   SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (1107, 1207) Delete From A_DetailAccIdent Where DetailAccCode = " & Cat &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 1107, N'رسيد خريد امانی', 1)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 1207, N'رسيد خريد قطعی', 1)" &
-                                   " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (" & Cat & ", N'تامين كننده آزمون', 1)" &
-                                   " Update GoodRecDlvH Set TypeNo = 1207, DetailCode = " & Cat & " Where RDType = 1 And RDNo = " & FirstNo &
+                   InvAccCostingTests.TypeEntered(1, 1107, "رسيد خريد امانی", 1)
+                   InvAccCostingTests.TypeEntered(1, 1207, "رسيد خريد قطعی", 1)
+                   ZenriRiaJobs5Tests.Account(1, Cat, "تامين كننده " & Cat)
+                   SQLLib.ExecuteX("Update GoodRecDlvH Set TypeNo = 1207, DetailCode = " & Cat & " Where RDType = 1 And RDNo = " & FirstNo &
                                    " Update GoodRecDlv Set BatchNo = 1, BatchYear = N'1405' Where RDNo In (" & FirstNo & ", " & FirstNo + 1 & ") And GoodCode = N'" & Cat & "-1'" &
                                    " Declare @I int Select @I = idRD From GoodRecDlvH Where RDType = 1 And RDNo = " & FirstNo & " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, @I" &
                                    " Select @I = idRD From GoodRecDlvH Where RDType = 2 And RDNo = " & FirstNo + 1 & " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, @I")
@@ -63,8 +62,14 @@ Public Class InvAccCosting5Tests
     <Fact>
     Public Sub BatchOfAReceiptLineIsCorrected()
         Purchase(9752, 97521)
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'9752-1' Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo) Values (N'1405', N'9752-1', 1)" &
-                                     " Insert Into G_GoodBatch (FinancYear, GoodCode, BatchNo) Values (N'1405', N'9752-1', 2)"))
+        For Each B In {"1", "2"}
+            MainTests.FromRibbon("انبار", "تعريف سري ساخت", Sub(F)
+                Dim C = Function(N As String) Members.Field(F, "_" & N)
+                C("GoodCode").Text = "9752-1" : Members.Invoke(C("GoodCode"), "OnLeave", EventArgs.Empty)
+                C("BatchNo").Text = B : Members.Invoke(C("BatchNo"), "OnLeave", EventArgs.Empty)
+                Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C("cmdSave").PerformClick()))
+            End Sub)
+        Next
         Dim Doc As Func(Of Object) = Function() TestDb.Scalar("Select idEstDoc From GoodRecDlvH Where RDType = 1 And RDNo = 97521")
         Dim OldDoc As Object = Nothing
         Ui.Run(Sub() OldDoc = Doc())

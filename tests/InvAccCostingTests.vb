@@ -23,6 +23,42 @@ Public Class InvAccCostingTests
         Next
     End Sub
 
+    ' Receipt (RDType 1) or delivery (2) type No (Desc) of class Cls entered on 014's "تنظيم انواع رسيد /تحويل" unless it is there; with Base, based on delivery type Base.
+    Friend Shared Sub TypeEntered(ByVal RDType As Integer, ByVal No As Integer, ByVal Desc As String, ByVal Cls As Integer, Optional ByVal Base As Integer = 0)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No)) > 0 Then Return
+        AssetJobsTests.Screen("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+            AssetJobsTests.Click(F, "cmdNewRD")
+            AssetJobsTests.Box(Of RadioButton)(F, "_optRDType_" & RDType - 1).Checked = True
+            Dim Code = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvType")
+            Code.Text = CStr(No)
+            Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+            AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = Desc
+            AssetJobsTests.Box(Of TextBox)(F, "txtRDClassCode").Text = CStr(Cls)
+            If Base <> 0 Then
+                AssetJobsTests.Box(Of CheckBox)(F, "chkBaseFlagRD").Checked = True
+                AssetJobsTests.Box(Of RadioButton)(F, "_optBaseTypeClass_1").Checked = True
+                AssetJobsTests.Box(Of TextBox)(F, "txtBaseTypeNoRD").Text = CStr(Base)
+            End If
+            Assert.Contains("ثبت شد", Dialogs.Answering(Sub() AssetJobsTests.Click(F, "cmdSaveRD")))
+        End Sub)
+    End Sub
+
+    ' Subsidiary account Code (Desc) added under total Total of the first subgroup on 006's "فرم معرفي حسابها" unless it is there.
+    Friend Shared Sub AccountEntered(ByVal Total As Integer, ByVal Code As Integer, ByVal Desc As String)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = " & Code)) > 0 Then Return
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
+            Dim D = CType(F, Sale.frmAccDefinition)
+            Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = CStr(Total)), 0)
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                 A.txtAstAccCode.Text = CStr(Code) : A.txtAstAccDesc.Text = Desc
+                                                                                                 A.cmdSave.PerformClick()
+                                                                                             End Sub))
+        End Sub)
+    End Sub
+
     ' Deletes the vouchers issued for the receipts/deliveries FirstNo.. (so the year's accounts are left as they were).
     Friend Shared Sub Unissued(ByVal FirstNo As Integer)
         Ui.Run(Sub() SQLLib.ExecuteX("Declare @I int Select @I = Min(idEstDoc) From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
@@ -197,12 +233,14 @@ Public Class InvAccCostingTests
     ' year's last day and comes into 1406 on its first (the stock moves with them); a second transfer is refused; delete takes both back.
     <Fact>
     Public Sub YearEndTransferCarriesTheStockIntoTheNextYearOnce()
-        Ui.Run(Sub()
-                   Seed(9714, 97131)
-                   SQLLib.ExecuteX("Insert Into A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) Values (N'1406', 0, 0, 0, 20455, 20819, 1406, 0)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 106, N'رسيد انتقالي', 6)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 206, N'تحويل انتقالي', 6)")
-               End Sub)
+        Ui.Run(Sub() Seed(9714, 97131))
+        MaliJobsTests.FromRibbon("تعريف سال مالي", Sub(F)
+            Dim Y = CType(F, Mali.frmAccFinYear)
+            Y.dcmFinancYear.Text = "1406" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+            Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() Y.cmdSave.PerformClick()))
+        End Sub)
+        TypeEntered(1, 106, "رسيد انتقالي", 6)
+        TypeEntered(2, 206, "تحويل انتقالي", 6)
         Dim Moved As Func(Of String, String) = Function(Year) String.Join(" ", SQLLib.SelectX("Select D.Amount, D.Price, H.StrDate From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.TypeNo In (106, 206) And D.FinancYear = N'" & Year & "' And D.GoodCode = N'9714-1'").Rows.Cast(Of DataRow).Select(Function(R) String.Join("/", R.ItemArray)))
         Dim Stock As Func(Of String, Double) = Function(Year) CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'" & Year & "' And InvCode = 1 And GoodCode = N'9714-1'"))
         Dim S As Double = Stock("1405")
@@ -266,11 +304,9 @@ Public Class InvAccCostingTests
     ' the fix listed on the delete screen is deleted with its voucher.
     <Fact>
     Public Sub DiscrepancyWithinTheToleranceIsPostedAndItsFixDeleted()
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("If Not Exists (Select * From A_AstAccIdent Where AstAccCode = 11102) Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11102, N'موجودي مواد', 111)" &
-                                   " If Not Exists (Select * From A_AstAccIdent Where AstAccCode = 11302) Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11302, N'مغايرت انبار', 113)")
-                   Seed(9716, 97151, "11102, 11302")
-               End Sub)
+        AccountEntered(111, 11102, "موجودي مواد")
+        AccountEntered(113, 11302, "مغايرت انبار")
+        Ui.Run(Sub() Seed(9716, 97151, "11102, 11302"))
         Dim Lines As Func(Of String) = Function() String.Join(" ", SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where AstAccCode In (11102, 11302) Order By idRow").Rows.Cast(Of DataRow).
                                                        Select(Function(R) R(0) & ":" & CDec(R(1)) & "/" & CDec(R(2))))
         Try

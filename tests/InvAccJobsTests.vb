@@ -23,6 +23,21 @@ Public Class InvAccJobsTests
         Throw New Exception(Value & " not in the grid")
     End Function
 
+    ' Good Code (Name) of category Cat, counted in عدد, entered on "معرفي كالا".
+    Friend Shared Sub GoodEntered(ByVal Code As String, ByVal Name As String, ByVal Cat As Integer)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            G.cmbCatCode.SelectedValue = Cat
+            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
+            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
+            G.GoodCode.Text = Code
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            G._dcmCountunit_1.Text = "عدد"
+            G.GoodName.Text = Name
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
     ' A category's inventory account typed in the grid is saved and its name shown; a code of five characters is put back.
     <Fact>
     Public Sub CategoryAccountTypedInTheGridIsSavedAndALongCodeIsPutBack()
@@ -69,8 +84,15 @@ Public Class InvAccJobsTests
     <Fact>
     Public Sub OrderFollowUpIsSavedWithItsDatesAsDayNumbers()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("If Not Exists (Select * From A_Arz Where ACode = 93) Insert Into A_Arz (ACode, AName) Values (93, N'يورو')")
         SQLLib.ExecuteX("Delete From B_OrderInfo")
+        AssetJobsTests.Screen("اموال", "معرفي نرخ ارز", Sub(F)
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "fglist")
+            For Each Cell In {"1 1 93", "1 2 يورو", "1 3 520000"}
+                Dim P = Cell.Split(" "c)
+                BuyConfigJobsTests.Typed(G, CInt(P(0)), CInt(P(1)), P(2))
+            Next
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+        End Sub)
         MainTests.FromRibbon("حسابداري انبار", "اطلاعات تكميلي و پيگيري سفارشات", Sub(F)
             Dim Cur = Box(Of ComboBox)(F, "PArzType")
             Assert.Contains("يورو", Cur.Items.Cast(Of DataRowView).Select(Function(V) CStr(V("AName"))))
@@ -211,8 +233,8 @@ Public Class InvAccJobsTests
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From GoodStock Where GoodCode In (N'9132', N'9133')")
         SQLLib.ExecuteX("Delete From Good Where GoodCode In (N'9132', N'9133')")
-        SQLLib.ExecuteX("Insert Into Good (GoodCode, GoodName, CatCode, CountUnit) Values (N'9132', N'مهره 8', 1, N'عدد')")
-        SQLLib.ExecuteX("Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchYear, Stock) Values (N'1405', 1, N'9132', N'1405', 12)")
+        GoodEntered("9132", "مهره 8", 1)
+        GoodInOutTests.Entered("رسيد انبار", "", "9132", "12")
         MainTests.FromRibbon("حسابداري انبار", "تغيير كد كالا", Sub(F)
             Dim C = CType(F, frmGoodCodeChange)
             C.OldGoodCode.Text = "9132"
@@ -253,21 +275,19 @@ Public Class InvAccJobsTests
     <Fact>
     Public Sub ReceiptDatedBeforeTheLastStocktakingIsNotEditable()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
-        SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (1, N'1405', 1, 9203, 101, 20100, N'1405/01/11')")
-        SQLLib.ExecuteX("Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount) Select idRD, 1, N'1405', 1, 9203, 1, N'1001', 2 From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = 9203")
+        Dim No = GoodInOutTests.Entered("رسيد انبار", "1405/01/11", "1001", "2")
         SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, ToDate, strToDate) Values (N'1405', 1, 1, 9301, N'1001', N'-1', 20110, N'1405/01/21')")
         Try
             MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
                 Dim G = CType(F, frmGoodInOut)
-                G.mseRDNo.Text = "9203"
+                G.mseRDNo.Text = CStr(No)
                 Assert.Empty(Shown(Sub() Members.Invoke(G, "mseRDNo_KeyDown", G.mseRDNo, New KeyEventArgs(Keys.Enter))))
                 Assert.Equal("1405/01/11", G.mseStrDate.Text)
                 Assert.Contains("تاريخ آخرين انبار گردانى انبار:1 از تاريخ سند مذكور بزرگتر است", Shown(Sub() G.TlbModify.PerformClick()))
             End Sub)
         Finally
             SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 1 And TagNo = 9301")
-            SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9203")
+            SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
         End Try
     End Sub
 
