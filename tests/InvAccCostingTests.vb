@@ -4,16 +4,17 @@ Imports Xunit
 
 ' Costing, vouchers and period end of inventory accounting (013_InvAcc) from frmMain's ribbon.
 Public Class InvAccCostingTests
-    ' Category Cat (stock and counter account: Accounts) with goods Cat-1 and Cat-2; receipt FirstNo of
-    ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09).
+    ' Category Cat (stock and counter account: Accounts) entered on "معرفي طبقه" with goods Cat-1 and Cat-2 on "معرفي كالا", unless there; receipt FirstNo of
+    ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09): SQL, as the receipt screen saves
+    ' no fee (a receipt's price comes from its purchase invoice) and a delivery's only from a pricing run.
     Friend Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal Accounts As String = "11101, 11301")
         TestDb.LoggedIn()
         SQLLib.ExecuteX("Delete From A_AccDocItems Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
-                        " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
-                        " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
-                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode, AstCode, DivAstCode) Values (" & Cat & ", N'آزمون سند', 1, " & Accounts & ")" &
-                        " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-1', N'آزمون', " & Cat & ")" &
-                        " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-2', N'آزمون', " & Cat & ")")
+                        " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2)
+        If CategoryEntered(Cat, "آزمون سند", If(Accounts = "Null, Null", {}, Split(Accounts, ", "))) Then
+            InvAccJobsTests.GoodEntered(Cat & "-1", "آزمون", Cat)
+            InvAccJobsTests.GoodEntered(Cat & "-2", "آزمون", Cat)
+        End If
         For Each V As Object() In {New Object() {1, 101, 0, "1", 10, 100}, New Object() {1, 101, 0, "2", 5, 40}, New Object() {2, 201, 1, "1", 4, 100}, New Object() {1, 101, 2, "2", 3, Nothing}}
             Dim No As Integer = FirstNo + CInt(V(2))
             SQLLib.ExecuteX("If Not Exists (Select * From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No & ") Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" &
@@ -22,6 +23,25 @@ Public Class InvAccCostingTests
                             V(4) & ", " & If(V(5) Is Nothing, "Null, Null", V(5) & ", " & CInt(V(4)) * CInt(V(5))) & " From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No)
         Next
     End Sub
+
+    ' Category Cat (Name, of the class "كالا و محصول"; stock and counter accounts typed when given) entered on "معرفي طبقه" unless it is there; whether it was.
+    Friend Shared Function CategoryEntered(ByVal Cat As Integer, ByVal Name As String, ByVal ParamArray Accounts As String()) As Boolean
+        If CInt(TestDb.Scalar("Select Count(*) From GoodCategory Where CatCode = " & Cat)) > 0 Then Return False
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, CStr(Cat))
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
+            For I = 0 To Accounts.Length - 1
+                BuyConfigJobsTests.Typed(G, G.Rows - 1, 3 + I, Accounts(I))
+            Next
+            Assert.True(G.StartEditing(G.Rows - 1, 9))
+            G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.EndsWith("كالا و محصول"))
+            Assert.True(G.FinishEditing())
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
+        Return True
+    End Function
 
     ' Receipt (RDType 1) or delivery (2) type No (Desc) of class Cls entered on 014's "تنظيم انواع رسيد /تحويل" unless it is there; with Base, based on delivery type Base.
     Friend Shared Sub TypeEntered(ByVal RDType As Integer, ByVal No As Integer, ByVal Desc As String, ByVal Cls As Integer, Optional ByVal Base As Integer = 0)

@@ -27,9 +27,13 @@ Public Class InvAccTests
 
     <Fact>
     Public Sub ChosenFinancialYearBecomesTheActiveYear()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From A_FinancYearInf Where FinancYear = N'1404'")) = 0 Then MaliJobsTests.FromRibbon("تعريف سال مالي", Sub(F)
+            Dim Y = CType(F, Mali.frmAccFinYear)
+            Y.dcmFinancYear.Text = "1404" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+            Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() Y.cmdSave.PerformClick()))
+        End Sub)
         Ui.Run(Sub()
-            SQLLib.ExecuteX("If Not Exists (Select * From A_FinancYearInf Where FinancYear = N'1404') " &
-                            "Insert Into A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) Values (N'1404', 0, 0, 0, 19725, 20089, 1404, 0)")
             Try
                 Using F As New frmFinancYearSelect
                     F.Show()

@@ -4,13 +4,12 @@ Imports Xunit
 
 ' Pricing of receipts and deliveries (013_InvAcc) from frmMain's ribbon: the method per category, then the weighted average.
 Public Class PricingTests
-    ' Category Cat with good Good: receipts of 10 at 100 and 30 at 200 on 1405/09/01 and 09/03, a delivery of 4 on 09/05 (warehouse 1).
+    ' Category Cat with good Good (on "معرفي طبقه" and "معرفي كالا"): receipts of 10 at 100 and 30 at 200 on 1405/09/01 and 09/03, a delivery of 4 on 09/05
+    ' (warehouse 1; SQL: the receipt screen saves no fee, and the delivery draws on stock that only a receipt's save posts).
     Private Shared Sub Seed(ByVal Cat As Integer, ByVal Good As String, ByVal FirstNo As Integer)
         TestDb.LoggedIn()
-        SQLLib.ExecuteX("Delete From GoodRecDlv Where GoodCode = N'" & Good & "' Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
-                        " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
-                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode) Values (" & Cat & ", N'آزمون', 1)" &
-                        " Insert Into Good (GoodCode, GoodName, CatCode, CalculatePricingType) Values (N'" & Good & "', N'آزمون', " & Cat & ", 0)")
+        SQLLib.ExecuteX("Delete From GoodRecDlv Where GoodCode = N'" & Good & "' Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2)
+        If InvAccCostingTests.CategoryEntered(Cat, "آزمون") Then InvAccJobsTests.GoodEntered(Good, "آزمون", Cat)
         For Each V As Integer() In {New Integer() {1, 101, 0, 10, 100}, New Integer() {1, 101, 2, 30, 200}, New Integer() {2, 201, 4, 4, 0}}
             Dim No As Integer = FirstNo + V(2) \ 2
             SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" & V(0) & ", N'1405', 1, " & No & ", " & V(1) & ", " &
@@ -52,7 +51,10 @@ Public Class PricingTests
     ' The method chosen for the loaded category is written to its goods.
     <Fact>
     Public Sub PricingTypeChosenForACategoryIsSaved()
-        Ui.Run(Sub() Seed(9601, "PT1", 96001))
+        Ui.Run(Sub()
+                   Seed(9601, "PT1", 96001)
+                   SQLLib.ExecuteX("Update Good Set CalculatePricingType = 0 Where GoodCode = N'PT1'") ' shown first as AVG: معرفي كالا saves no method, only this screen does
+               End Sub)
         MainTests.FromRibbon("حسابداري انبار", "فرم تعيين نوع قيمت گذاري کالا",
                              Sub(F)
                                  Dim P = CType(F, frmCalculatePricingType)
@@ -92,7 +94,7 @@ Public Class PricingTests
     <Fact>
     Public Sub PerWarehousePricingPricesWithinTheWarehouseAndRefusesMissingStock()
         Ui.Run(Sub()
-                   Seed(9603, "PT3", 96021)
+                   Seed(9603, "PT3", 96021) ' the delivery made 50, above the stock (its screen refuses that), by SQL
                    SQLLib.ExecuteX("Update GoodRecDlv Set Amount = 50 Where RDType = 2 And GoodCode = N'PT3'")
                End Sub)
         FromRibbon(Of frmCalculatePricingInv)("قيمت گذاري رسيد / تحويل به تفکیک انبار ...",
