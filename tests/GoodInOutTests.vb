@@ -116,25 +116,25 @@ Public Class GoodInOutTests
     <Fact>
     Public Sub DeletedReceiptLeavesNoRowsAndGivesItsStockBackUnlessADeliveryIsBasedOnItOrItsPeriodIsClosed()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        Seeded(1, 9202, "1002", 6)
-        Seeded(2, 9202, "1002", 1, 9202)
+        Dim No = Entered("رسيد انبار", "1405/01/11", "1002", "6")
+        Seeded(2, 9202, "1002", 1, No) ' SQL: the plain delivery type takes no base line on its screen
         Screen("رسيد انبار", Sub(G)
             Dim S = Stock("1002")
-            Loaded(G, 9202)
+            Loaded(G, No)
             Assert.Contains("تحويل با شماره 9202 در انبار: انبار مركزي بر اساس اين رسيد ثبت شده است", Shown(Sub() G.TlbDel.PerformClick()))
             SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 2, 1, 9202")
             SQLLib.ExecuteX("Insert Into INA_LastState (InvCode, CalcFDate) Values (1, 20101)")
             Try
-                Loaded(G, 9202)
+                Loaded(G, No)
                 Shown(Sub() G.TlbDel.PerformClick())
-                Assert.Equal("1002x6", Lines(1, "9202"))
+                Assert.Equal("1002x6", Lines(1, CStr(No)))
             Finally
                 SQLLib.ExecuteX("Delete From INA_LastState Where InvCode = 1")
             End Try
-            Loaded(G, 9202)
+            Loaded(G, No)
             Shown(Sub() G.TlbDel.PerformClick())
-            Assert.Equal("", Lines(1, "9202"))
-            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo = 9202")))
+            Assert.Equal("", Lines(1, CStr(No)))
+            Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From GoodRecDlvH Where RDType = 1 And FinancYear = N'1405' And RDNo = " & No)))
             Assert.Equal(S + 1 - 6, Stock("1002"))
         End Sub)
     End Sub

@@ -43,6 +43,17 @@ Public Class InvAccCostingTests
         Return True
     End Function
 
+    ' The stock account (and the counter account, when given) of category Cat typed on its row of "معرفي طبقه" and saved.
+    Friend Shared Sub Accounted(ByVal Cat As Integer, ByVal Ast As String, ByVal DivAst As String)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = CStr(Cat))
+            BuyConfigJobsTests.Typed(G, R, 3, Ast)
+            If DivAst <> "" Then BuyConfigJobsTests.Typed(G, R, 4, DivAst)
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
     ' Receipt (RDType 1) or delivery (2) type No (Desc) of class Cls entered on 014's "تنظيم انواع رسيد /تحويل" unless it is there; with Base, based on delivery type Base.
     Friend Shared Sub TypeEntered(ByVal RDType As Integer, ByVal No As Integer, ByVal Desc As String, ByVal Cls As Integer, Optional ByVal Base As Integer = 0)
         Ui.Run(AddressOf TestDb.LoggedIn)

@@ -94,6 +94,8 @@ Public Class InvAccJobs4Tests
     <Fact>
     Public Sub ReceiptAndDeliveryOfEstimatingTypesArePricedAtTheAverageFeeAndTheStandardRate()
         Ui.Run(AddressOf TestDb.LoggedIn)
+        ' SQL: no screen writes a type's momEstimationFlag (014's type screen leaves it), a good's average fee (its box on معرفي كالا is disabled)
+        ' or a rate's shares in force without their commit, which prices the year's lines
         SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (197, 297)")
         SQLLib.ExecuteX("Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, momEstimationFlag) Values (1, 197, N'رسيد برآوردي', 1, 1)")
         SQLLib.ExecuteX("Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, momEstimationFlag) Values (2, 297, N'حواله برآوردي', 2, 1)")
@@ -120,8 +122,9 @@ Public Class InvAccJobs4Tests
     Public Sub ReceiptOfAMomentTypeGetsItsVoucherAsItIsSaved()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType = 198")
+        ' SQL: no screen writes a type's momEstimationFlag and momentFlag, or a good's average fee (its box on معرفي كالا is disabled)
         SQLLib.ExecuteX("Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, momEstimationFlag, momentFlag) Values (1, 198, N'رسيد با سند آني', 1, 1, 1)")
-        SQLLib.ExecuteX("Update GoodCategory Set AstCode = 11101, DivAstCode = 11301 Where CatCode = 1")
+        InvAccCostingTests.Accounted(1, "11101", "11301")
         SQLLib.ExecuteX("Update Good Set AvgFee = 2500 Where GoodCode = N'1002'")
         SQLLib.ExecuteX("Update Good Set AvgFee = Null Where GoodCode = N'1001'")
         MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)

@@ -43,9 +43,9 @@ Public Class InvAccJobsTests
     Public Sub CategoryAccountTypedInTheGridIsSavedAndALongCodeIsPutBack()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (1351, 1352)")
-        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (1351, N'موجودي مواد', 13)")
-        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (1352, N'موجودي كالاي ساخته شده', 13)")
-        SQLLib.ExecuteX("Update GoodCategory Set AstCode = 1351 Where CatCode = 1")
+        InvAccCostingTests.AccountEntered(111, 1351, "موجودي مواد")
+        InvAccCostingTests.AccountEntered(111, 1352, "موجودي كالاي ساخته شده")
+        InvAccCostingTests.Accounted(1, "1351", "")
         MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه كالا", Sub(F)
             Dim G = Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "dgList")
             Dim R = GridRow(G, 0, "1")
@@ -66,7 +66,7 @@ Public Class InvAccJobsTests
     <Fact>
     Public Sub VoucherKindFlagToggledInTheGridIsSaved()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        SQLLib.ExecuteX("Delete From BaseDoc Where OpCode = 9301")
+        SQLLib.ExecuteX("Delete From BaseDoc Where OpCode = 9301") ' the voucher kind by SQL: no screen adds a BaseDoc row
         SQLLib.ExecuteX("Insert Into BaseDoc (OpCode, DocDesc, sysId, DocFlag) Values (9301, N'سند رسيد انبار', 3, 0)")
         MainTests.FromRibbon("حسابداري انبار", "سند حسابداري", Sub(F)
             Dim A = CType(F, frmAccDoc)
