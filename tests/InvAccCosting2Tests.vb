@@ -70,6 +70,7 @@ Public Class InvAccCosting2Tests
     Public Sub StandardRatesAreEnteredDroppedAndApplied()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9721, 97201)
+                   ' SQL on Seed's priced lines (SQL, see Seed), over which the rate screens refuse a rate (a priced receipt in the year)
                    SQLLib.ExecuteX("Update GoodRecDlv Set Fee = Null, Price = Null Where RDNo Between 97201 And 97203 And GoodCode = N'9721-1' Delete From INA_StandardFee Where GoodCode Like N'9721-%'")
                End Sub)
         Dim Enter = Function(F As frmUpdateStandardFee, Shares As String()) As String
@@ -108,6 +109,7 @@ Public Class InvAccCosting2Tests
     Public Sub ReceiptsAndDeliveriesArePricedAtTheStandardRate()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9722, 97211)
+                   ' SQL: a rate in force over lines still unpriced; its commit on "اعمال نرخ استاندارد اصلاحي" prices the year's lines at once (INA_spSTDPrice)
                    SQLLib.ExecuteX("Update GoodRecDlv Set Fee = Null, Price = Null Where RDNo Between 97211 And 97213" &
                                    " Delete From INA_StandardFee Where GoodCode Like N'9722-%'" &
                                    " Insert Into INA_StandardFee (FinancYear, GoodCode, MatShare, WageShare, OverShare, StdMatShare, StdWageShare, StdOverShare) Values (N'1405', N'9722-1', 60, 30, 10, 60, 30, 10)")
@@ -133,6 +135,7 @@ Public Class InvAccCosting2Tests
     Public Sub StandardPricedReceiptsGetTheirVouchersAfterTheLastChangeIsTakenBack()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9723, 97221)
+                   ' SQL on Seed's priced lines (SQL, see Seed), over which the rate screens refuse a rate (a priced receipt in the year)
                    SQLLib.ExecuteX("Update GoodRecDlv Set MatPrice = Amount * 60, WagePrice = Amount * 30, OverPrice = Amount * 10 Where RDNo Between 97221 And 97223 And GoodCode = N'9723-1'" &
                                    " Delete From INA_StandardFee Where GoodCode Like N'9723-%'" &
                                    " Insert Into INA_StandardFee (FinancYear, GoodCode, MatShare, WageShare, OverShare, StdMatShare, StdWageShare, StdOverShare, PreMatShare, PreWageShare, PreOverShare) Values (N'1405', N'9723-1', 60, 30, 10, 60, 30, 10, 50, 30, 10)")

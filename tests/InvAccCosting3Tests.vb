@@ -8,6 +8,7 @@ Public Class InvAccCosting3Tests
     ' as the standard rate (Standard) or the product costing leaves them.
     Private Shared Sub Evaluated(ByVal Cat As Integer, ByVal FirstNo As Integer, ByVal Standard As Boolean)
         InvAccCostingTests.Seed(Cat, FirstNo)
+        ' SQL on Seed's priced lines (SQL, see Seed), over which the rate screens refuse a rate (a priced receipt in the year)
         SQLLib.ExecuteX("Update GoodRecDlv Set MatPrice = Price * 0.6, WagePrice = Price * 0.3, OverPrice = Price * 0.1 Where RDNo Between " & FirstNo & " And " & FirstNo + 1 & " And GoodCode = N'" & Cat & "-1'" &
                         " Delete From INA_StandardFee Where GoodCode Like N'" & Cat & "-%'" &
                         If(Standard, " Insert Into INA_StandardFee (FinancYear, GoodCode, MatShare, WageShare, OverShare, StdMatShare, StdWageShare, StdOverShare) Values (N'1405', N'" & Cat & "-1', 60, 30, 10, 60, 30, 10)", ""))
@@ -64,6 +65,7 @@ Public Class InvAccCosting3Tests
     Public Sub NegativeStockIsMendedByDatingAReceiptBack()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9733, 97321)
+                   ' SQL on Seed's priced lines and a priced receipt (the receipt screen saves no fee, see Seed)
                    SQLLib.ExecuteX("Update GoodRecDlv Set GoodCode = N'9733-2', Amount = 7 Where RDType = 2 And RDNo = 97322" &
                                    " Update GoodRecDlv Set Fee = 40, Price = 120 Where RDNo = 97323" &
                                    " Delete From GoodRecDlv Where RDNo = 97324 Delete From GoodRecDlvH Where RDNo = 97324" &
@@ -115,6 +117,7 @@ Public Class InvAccCosting3Tests
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9734, 97331)
                    Dim Uid = Function(G As String) CInt(TestDb.Scalar("Select RD_UID From GoodRecDlv Where RDType = 1 And RDNo = 97331 And GoodCode = N'" & G & "'"))
+                   ' SQL: no screen adds an invoice type (FactType)
                    SQLLib.ExecuteX("Delete From FactItem1 Where TypeNo = 9734 Delete From Fact Where TypeNo = 9734 Delete From FactType Where TypeNo = 9734" &
                                    " Insert Into FactType (TypeNo, TypeDsc, PricingMask) Values (9734, N'فاكتور خريد', 3)" &
                                    " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, InvCode, FactPrice, AddTotal, RedTotal) Values (9734, N'1405', 97331, " & DateConvert.DtoN("1405/09/10") & ", N'1405/09/10', 1, 1430, 130, 50)" &

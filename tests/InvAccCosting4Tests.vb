@@ -108,6 +108,7 @@ Public Class InvAccCosting4Tests
     Public Sub ProductReceiptsArePricedAtTheirMaterialsWageAndOverhead()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9743, 97421)
+                   ' SQL on Seed's priced lines (SQL, see Seed), over which the rate screens refuse a rate (a priced receipt in the year)
                    SQLLib.ExecuteX("Update GoodRecDlv Set BatchNo = 1, BatchYear = N'1405' Where RDType = 1 And RDNo = 97423" &
                                    " Update GoodRecDlv Set prodGoodCode = N'9743-2', prodBatchNo = 1, prodBatchYear = N'1405' Where RDType = 2 And RDNo = 97422" &
                                    " Delete From INA_StandardFee Where GoodCode Like N'9743-%'" &
@@ -131,6 +132,7 @@ Public Class InvAccCosting4Tests
     Public Sub MaterialShareOfAProductIsCorrectedFromItsBill()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9744, 97431)
+                   ' SQL: the bill of materials (BOM) is kept by a production system not in this repository; the rate as in Seed's other tests
                    SQLLib.ExecuteX("Delete From INA_StandardFee Where GoodCode Like N'9744-%' Delete From BOM Where ProdCode = N'9744-1'" &
                                    " Insert Into BOM (ProdCode, MatCode, Amount) Values (N'9744-1', N'9744-2', 2)" &
                                    " Insert Into INA_StandardFee (FinancYear, GoodCode, MatShare, WageShare, OverShare, StdMatShare, StdWageShare, StdOverShare) Values (N'1405', N'9744-1', 60, 30, 10, 60, 30, 10)")

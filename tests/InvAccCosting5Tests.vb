@@ -12,6 +12,7 @@ Public Class InvAccCosting5Tests
                    InvAccCostingTests.TypeEntered(1, 1107, "رسيد خريد امانی", 1)
                    InvAccCostingTests.TypeEntered(1, 1207, "رسيد خريد قطعی", 1)
                    ZenriRiaJobs5Tests.Account(1, Cat, "تامين كننده " & Cat)
+                   ' SQL on Seed's priced lines (SQL, see Seed): its receipt made a final purchase of the supplier, batch 1, with the vouchers issued
                    SQLLib.ExecuteX("Update GoodRecDlvH Set TypeNo = 1207, DetailCode = " & Cat & " Where RDType = 1 And RDNo = " & FirstNo &
                                    " Update GoodRecDlv Set BatchNo = 1, BatchYear = N'1405' Where RDNo In (" & FirstNo & ", " & FirstNo + 1 & ") And GoodCode = N'" & Cat & "-1'" &
                                    " Declare @I int Select @I = idRD From GoodRecDlvH Where RDType = 1 And RDNo = " & FirstNo & " Exec INA_spDocControlDocGenWithiDRD N'1405', 1, Null, 3, 1, @I" &

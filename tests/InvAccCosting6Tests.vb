@@ -57,6 +57,7 @@ Public Class InvAccCosting6Tests
     Public Sub EndOfPeriodReversalPricesAPricedDeliveryAgain()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9762, 97621)
+                   ' SQL: the receipt's fee corrected after its delivery was priced; the receipt screen saves no fee (see Seed)
                    SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 120, Price = 1200 Where RDType = 1 And RDNo = 97621 And GoodCode = N'9762-1'")
                End Sub)
         Dim Texts As New List(Of String)

@@ -276,7 +276,7 @@ Public Class InvAccJobsTests
     Public Sub ReceiptDatedBeforeTheLastStocktakingIsNotEditable()
         Ui.Run(AddressOf TestDb.LoggedIn)
         Dim No = GoodInOutTests.Entered("رسيد انبار", "1405/01/11", "1001", "2")
-        SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, ToDate, strToDate) Values (N'1405', 1, 1, 9301, N'1001', N'-1', 20110, N'1405/01/21')")
+        StocktakingTests.Tags(1, 1, "1405/01/21")
         Try
             MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
                 Dim G = CType(F, frmGoodInOut)
@@ -286,7 +286,7 @@ Public Class InvAccJobsTests
                 Assert.Contains("تاريخ آخرين انبار گردانى انبار:1 از تاريخ سند مذكور بزرگتر است", Shown(Sub() G.TlbModify.PerformClick()))
             End Sub)
         Finally
-            SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 1 And TagNo = 9301")
+            SQLLib.ExecuteX("Delete From I_InvVerify Where InvCode = 1 And [Month] = 1")
             SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, " & No)
         End Try
     End Sub

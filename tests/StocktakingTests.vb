@@ -10,7 +10,8 @@ Public Class StocktakingTests
         End Get
     End Property
 
-    ' Warehouse 74 with its stock; Tagged adds tags 1 and 2 of month 12 for ST1 and ST2 (dated 1405/12/20 when Dated).
+    ' Warehouse 74 with its stock (SQL: stock without receipts, as the tests count the warehouse's receipts); Tagged adds tags 1 and 2 of month 12
+    ' for ST1 and ST2 on their screens (Tags; dated 1405/12/20 when Dated).
     Friend Shared Sub Seed(ByVal Tagged As Boolean, Optional ByVal Dated As Boolean = False)
         Ui.Run(Sub()
                    TestDb.LoggedIn()
@@ -20,10 +21,29 @@ Public Class StocktakingTests
                                    " Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'" & Year & "', 5)" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'" & Year & "', 7)")
-                   If Tagged Then SQLLib.ExecuteX("Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Values (N'" & Year & "', 12, 74, 1, N'ST1', N'-1', 1, 5, " &
-                                                  If(Dated, DateConvert.DtoN("1405/12/20") & ", N'1405/12/20'", "Null, Null") & ")" &
-                                                  " Insert Into I_InvVerify (FinancYear, [Month], InvCode, TagNo, GoodCode, BatchYear, SerialNoBatch, Stock, ToDate, strToDate) Select FinancYear, 12, 74, 2, N'ST2', N'-1', 2, 7, ToDate, strToDate From I_InvVerify Where InvCode = 74 And TagNo = 1")
                End Sub)
+        If Tagged Then Tags(74, 12, If(Dated, "1405/12/20", ""))
+    End Sub
+
+    ' Tags made for the goods in stock of warehouse Inv in month Month on "ايجاد برگ شمارش انبارگرداني", dated Day on "زمان شروع انبار گرداني" when given.
+    Friend Shared Sub Tags(ByVal Inv As Short, ByVal Month As Integer, ByVal Day As String)
+        MainTests.FromRibbon("حسابداري انبار", "ايجاد برگ شمارش انبارگرداني", Sub(F)
+            Dim G = CType(F, frmInvVerify_Generate)
+            G.cmbInv.SelectedValue = Inv
+            G.Month_Renamed.SelectedIndex = Month - 1
+            Members.Invoke(G, "Month_Renamed_Leave", G.Month_Renamed, EventArgs.Empty)
+            G.cmdShow.PerformClick()
+            G.chkSelectAll.CheckState = CheckState.Checked
+            Assert.Contains("تگها توليد شده اند", Dialogs.Answering(Sub() G.cmdTagGen.PerformClick()))
+        End Sub)
+        If Day = "" Then Return
+        MainTests.FromRibbon("حسابداري انبار", "زمان شروع انبار گرداني", Sub(F)
+            Dim T = CType(F, frmInvVerify_time)
+            T.DataCombo1.SelectedValue = Inv
+            T.Month_Renamed.SelectedIndex = Month - 1
+            T.mseToDate.Text = Day
+            Assert.Contains("عمليات انجام شد ", Dialogs.Answering(Sub() T.okbutton.PerformClick()))
+        End Sub)
     End Sub
 
     Private Shared Sub Clean()
