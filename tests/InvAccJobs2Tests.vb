@@ -180,7 +180,7 @@ Public Class InvAccJobs2Tests
         Assert.Equal("قسمت مواد اوليه|1|0", String.Join("|", SQLLib.SelectX("Select LcnName, InvCode, LcnType From I_Location Where LcnCode = N'W1R9' And LcnPID Is Null").Rows(0).ItemArray))
         SQLLib.ExecuteX("Delete From I_Location Where LcnCode = N'W1R9'")
     End Sub
-    ' A receipt or delivery of warehouse 1 with one line of good 1001 (as InvAccJobsTests seeds one).
+    ' A receipt or delivery of warehouse 1 with one line of good 1001, by SQL (here last year's receipt, of 1404, which a fresh database does not define).
     Private Shared Sub Voucher(ByVal Year As String, ByVal RDType As Integer, ByVal TypeNo As Integer, ByVal RDNo As Integer, ByVal Amount As Double)
         SQLLib.ExecuteX("I_spDeleteRecDlv N'" & Year & "', " & RDType & ", 1, " & RDNo)
         SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" & RDType & ", N'" & Year & "', 1, " & RDNo & ", " & TypeNo & ", " & DateConvert.DtoN(Year & "/02/01") & ", N'" & Year & "/02/01')")
@@ -191,11 +191,10 @@ Public Class InvAccJobs2Tests
     <Fact>
     Public Sub GoodStateShowsTheYearsReceiptsDeliveriesAndStock()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        Dim Made = {({"1405", "1", "101", "9311", "10"}), ({"1405", "1", "101", "9312", "5"}), ({"1405", "2", "201", "9313", "4"}), ({"1404", "1", "101", "9314", "7"})}
+        Dim Made = {({"1405", "1", "101", CStr(GoodInOutTests.Entered("رسيد انبار", "1405/02/01", "1001", "10")), "10"}), ({"1405", "1", "101", CStr(GoodInOutTests.Entered("رسيد انبار", "1405/02/01", "1001", "5")), "5"}),
+                    ({"1405", "2", "201", CStr(GoodInOutTests.Entered("حواله انبار", "1405/02/01", "1001", "4")), "4"}), ({"1404", "1", "101", "9314", "7"})}
         Try
-            For Each V In Made
-                Voucher(V(0), CInt(V(1)), CInt(V(2)), CInt(V(3)), CDbl(V(4)))
-            Next
+            Voucher("1404", 1, 101, 9314, 7)
             MainTests.FromRibbon("حسابداري انبار", "وضعيت كالا", Sub(F)
                 Dim S = CType(F, frmGoodStock)
                 S.txtCode.Text = "1001"
