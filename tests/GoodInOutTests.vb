@@ -123,13 +123,16 @@ Public Class GoodInOutTests
             Loaded(G, No)
             Assert.Contains("تحويل با شماره 9202 در انبار: انبار مركزي بر اساس اين رسيد ثبت شده است", Shown(Sub() G.TlbDel.PerformClick()))
             SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 2, 1, 9202")
-            SQLLib.ExecuteX("Insert Into INA_LastState (InvCode, CalcFDate) Values (1, 20101)")
+            InvAccCostingTests.FromRibbon(Of frmInvClosing)("بستن عمليات انبار", Sub(C)
+                                                                                 C.ToDate.Text = "1405/01/11"
+                                                                                 InvAccCostingTests.SayingYes(Sub() C.cmdAction(1).PerformClick())
+                                                                             End Sub)
             Try
                 Loaded(G, No)
                 Shown(Sub() G.TlbDel.PerformClick())
                 Assert.Equal("1002x6", Lines(1, CStr(No)))
             Finally
-                SQLLib.ExecuteX("Delete From INA_LastState Where InvCode = 1")
+                SQLLib.ExecuteX("Delete From INA_LastState Where InvCode = 1 Delete From C_InList Delete From C_QueueCreateDate")
             End Try
             Loaded(G, No)
             Shown(Sub() G.TlbDel.PerformClick())
