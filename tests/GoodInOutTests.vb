@@ -107,6 +107,7 @@ Public Class GoodInOutTests
             Assert.Empty(Shown(Sub() G.cmdSave.PerformClick()))
             Assert.Equal("1001x7", Lines(1, CStr(No)))
             Assert.Equal(S + 3, Stock("1001"))
+            ' SQL: no screen issues an invoice on a plain receipt's line (FactItem1.RD_UID)
             SQLLib.ExecuteX("Insert Into FactItem1 (TypeNo, FinancYear, FactNo, FactRowId, GoodCode, Amount, RD_UID) Select 1, N'1405', 9201, 1, GoodCode, Amount, RD_UID From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = " & No)
             Loaded(G, No)
             Assert.Contains("براساس اين رسيد فاكتور به شماره: 9201 صادرشده است بنابراين قابل اصلاح نيست", Shown(Sub() G.TlbModify.PerformClick()))

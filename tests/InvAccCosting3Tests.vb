@@ -117,7 +117,7 @@ Public Class InvAccCosting3Tests
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9734, 97331)
                    Dim Uid = Function(G As String) CInt(TestDb.Scalar("Select RD_UID From GoodRecDlv Where RDType = 1 And RDNo = 97331 And GoodCode = N'" & G & "'"))
-                   ' SQL: no screen adds an invoice type (FactType)
+                   ' SQL: no screen adds an invoice type (FactType) or issues a purchase invoice on a receipt's lines (FactItem1.RD_UID)
                    SQLLib.ExecuteX("Delete From FactItem1 Where TypeNo = 9734 Delete From Fact Where TypeNo = 9734 Delete From FactType Where TypeNo = 9734" &
                                    " Insert Into FactType (TypeNo, TypeDsc, PricingMask) Values (9734, N'فاكتور خريد', 3)" &
                                    " Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, InvCode, FactPrice, AddTotal, RedTotal) Values (9734, N'1405', 97331, " & DateConvert.DtoN("1405/09/10") & ", N'1405/09/10', 1, 1430, 130, 50)" &
