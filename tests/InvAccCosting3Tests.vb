@@ -152,6 +152,7 @@ Public Class InvAccCosting3Tests
     Public Sub LastPricingRunIsTakenBack()
         Ui.Run(Sub()
                    InvAccCostingTests.Seed(9735, 97341)
+                   ' SQL: a run on "قيمت گذاري رسيد و حواله" up to 09/05, before the seeded moves, prices nothing and is not kept
                    SQLLib.ExecuteX("Delete From INA_CalculateHistory Where CatCode = 9735" &
                                    " Insert Into INA_CalculateHistory (CalculateDate, CalculateNumber, strCalculateDate, UserCode, SysCode, CatCode, FinancYear) Values (" & DateConvert.DtoN("1405/09/05") & ", 1, N'1405/09/05', 1, 3, 9735, 1405)" &
                                    " Insert Into INA_CalculateHistory (CalculateDate, CalculateNumber, strCalculateDate, UserCode, SysCode, CatCode, FinancYear) Values (" & DateConvert.DtoN("1405/09/20") & ", 2, N'1405/09/20', 1, 3, 9735, 1405)")
