@@ -161,6 +161,7 @@ Public Class InvAccCosting4Tests
                    InvAccCostingTests.Seed(9745, 97451)
                    InvAccCostingTests.TypeEntered(1, 1118, "رسيد تعديل بخشنامه", 7)
                    InvAccCostingTests.TypeEntered(2, 1611, "تحويل تعديل بخشنامه", 7)
+                   ' SQL: 008's three-price circular lists only goods of category 11 (not 9745-1), and Seed's lines are SQL (see Seed)
                    SQLLib.ExecuteX("Delete From GoodPriceType Where PId = 9745 Delete From GoodPriceTypeH Where PId = 9745" &
                                    " Insert Into GoodPriceTypeH (PId, InDate, FromDate, ToDate, Pref) Values (9745, " & DateConvert.DtoN("1405/09/19") & ", " & DateConvert.DtoN("1405/09/20") & ", " & DateConvert.DtoN("1405/12/29") & ", N'آزمون')" &
                                    " Insert Into GoodPriceType (PId, GoodCode, Pfprice) Values (9745, N'9745-1', 120)" &
