@@ -10,15 +10,17 @@ Public Class StocktakingTests
         End Get
     End Property
 
-    ' Warehouse 74 with its stock (SQL: stock without receipts, as the tests count the warehouse's receipts); Tagged adds tags 1 and 2 of month 12
-    ' for ST1 and ST2 on their screens (Tags; dated 1405/12/20 when Dated).
+    ' Warehouse 74 with its stock of goods ST1 and ST2 (entered on معرفي كالا); Tagged adds tags 1 and 2 of month 12 for them on their screens (Tags;
+    ' dated 1405/12/20 when Dated). SQL: a warehouse added on معرفي شعبه /انبار gets no I_UserTypeInvAllow row (Z_trUserTypeInvAllow adds them for new
+    ' user types only), so 014's انبارهاي مجاز انواع كاربر cannot allow it; the stock goes in without receipts, as the tests count the warehouse's receipts.
     Friend Shared Sub Seed(ByVal Tagged As Boolean, Optional ByVal Dated As Boolean = False)
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Clean()
+                   InvAccJobsTests.GoodEntered("ST1", "كالا شمارش1", 1)
+                   InvAccJobsTests.GoodEntered("ST2", "كالا شمارش2", 1)
                    SQLLib.ExecuteX("Insert Into Inventory (InvCode, InvName, InvType) Values (74, N'انبار شمارش', 1)" &
                                    " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 74, AllowFlag From I_UserTypeInvAllow Where InvCode = 1" &
-                                   " Insert Into Good (GoodCode, GoodName) Values (N'ST1', N'كالا شمارش1') Insert Into Good (GoodCode, GoodName) Values (N'ST2', N'كالا شمارش2')" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'" & Year & "', 5)" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'" & Year & "', 7)")
                End Sub)
@@ -171,8 +173,7 @@ Public Class StocktakingTests
     Public Sub SingleTagIsFoundForItsCount()
         Seed(True, True)
         Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate) Values (1, N'" & Year & "', 74, 97402, 101, " & DateConvert.DtoN("1405/12/01") & ")" &
-                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97402, N'ST2', 6 From GoodRecDlvH Where InvCode = 74" &
-                                     " Update Good Set CountUnit = N'عدد', CatCode = (Select Min(CatCode) From GoodCategory Where catType = 1) Where GoodCode = N'ST2'"))
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97402, N'ST2', 6 From GoodRecDlvH Where InvCode = 74"))
         OnScreen("ورود اطلاعات انبارگرداني-تك ركورد",
                  Sub(F)
                      Dim S = CType(F, frmInvVerify_Ins_single)
