@@ -94,8 +94,7 @@ Public Class InvAccJobs4Tests
     <Fact>
     Public Sub ReceiptAndDeliveryOfEstimatingTypesArePricedAtTheAverageFeeAndTheStandardRate()
         Ui.Run(AddressOf TestDb.LoggedIn)
-        ' SQL: no screen writes a type's momEstimationFlag (014's type screen leaves it), a good's average fee (its box on معرفي كالا is disabled)
-        ' or a rate's shares in force without their commit, which prices the year's lines
+        ' SQL: no screen writes a type's momEstimationFlag (014's type screen leaves it) or a good's average fee (its box on معرفي كالا is disabled)
         SQLLib.ExecuteX("Delete From GoodRDType Where RecDlvType In (197, 297)")
         SQLLib.ExecuteX("Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, momEstimationFlag) Values (1, 197, N'رسيد برآوردي', 1, 1)")
         SQLLib.ExecuteX("Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode, momEstimationFlag) Values (2, 297, N'حواله برآوردي', 2, 1)")
