@@ -4,16 +4,17 @@ Imports Xunit
 
 ' Costing, vouchers and period end of inventory accounting (013_InvAcc) from frmMain's ribbon.
 Public Class InvAccCostingTests
-    ' Category Cat (stock and counter account: Accounts) with goods Cat-1 and Cat-2; receipt FirstNo of
-    ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09).
+    ' Category Cat (stock and counter account: Accounts) entered on "معرفي طبقه" with goods Cat-1 and Cat-2 on "معرفي كالا", unless there; receipt FirstNo of
+    ' 10 x 100 and 5 x 40, delivery FirstNo+1 of 4 x 100, and receipt FirstNo+2 not priced yet (warehouse 1, 1405/09): SQL, as the receipt screen saves
+    ' no fee (a receipt's price comes from its purchase invoice) and a delivery's only from a pricing run.
     Friend Shared Sub Seed(ByVal Cat As Integer, ByVal FirstNo As Integer, Optional ByVal Accounts As String = "11101, 11301")
         TestDb.LoggedIn()
         SQLLib.ExecuteX("Delete From A_AccDocItems Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
-                        " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2 &
-                        " Delete From Good Where CatCode = " & Cat & " Delete From GoodCategory Where CatCode = " & Cat &
-                        " Insert Into GoodCategory (CatCode, CatName, CatclassCode, AstCode, DivAstCode) Values (" & Cat & ", N'آزمون سند', 1, " & Accounts & ")" &
-                        " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-1', N'آزمون', " & Cat & ")" &
-                        " Insert Into Good (GoodCode, GoodName, CatCode) Values (N'" & Cat & "-2', N'آزمون', " & Cat & ")")
+                        " Delete From GoodRecDlv Where RDNo Between " & FirstNo & " And " & FirstNo + 2 & " Delete From GoodRecDlvH Where RDNo Between " & FirstNo & " And " & FirstNo + 2)
+        If CategoryEntered(Cat, "آزمون سند", If(Accounts = "Null, Null", {}, Split(Accounts, ", "))) Then
+            InvAccJobsTests.GoodEntered(Cat & "-1", "آزمون", Cat)
+            InvAccJobsTests.GoodEntered(Cat & "-2", "آزمون", Cat)
+        End If
         For Each V As Object() In {New Object() {1, 101, 0, "1", 10, 100}, New Object() {1, 101, 0, "2", 5, 40}, New Object() {2, 201, 1, "1", 4, 100}, New Object() {1, 101, 2, "2", 3, Nothing}}
             Dim No As Integer = FirstNo + CInt(V(2))
             SQLLib.ExecuteX("If Not Exists (Select * From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No & ") Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate, StrDate) Values (" &
@@ -21,6 +22,72 @@ Public Class InvAccCostingTests
                             " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount, Fee, Price) Select idRD, RDType, FinancYear, InvCode, RDNo, N'" & Cat & "-" & V(3) & "', " &
                             V(4) & ", " & If(V(5) Is Nothing, "Null, Null", V(5) & ", " & CInt(V(4)) * CInt(V(5))) & " From GoodRecDlvH Where RDType = " & V(0) & " And RDNo = " & No)
         Next
+    End Sub
+
+    ' Category Cat (Name, of the class "كالا و محصول"; stock and counter accounts typed when given) entered on "معرفي طبقه" unless it is there; whether it was.
+    Friend Shared Function CategoryEntered(ByVal Cat As Integer, ByVal Name As String, ByVal ParamArray Accounts As String()) As Boolean
+        If CInt(TestDb.Scalar("Select Count(*) From GoodCategory Where CatCode = " & Cat)) > 0 Then Return False
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, CStr(Cat))
+            BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
+            For I = 0 To Accounts.Length - 1
+                BuyConfigJobsTests.Typed(G, G.Rows - 1, 3 + I, Accounts(I))
+            Next
+            Assert.True(G.StartEditing(G.Rows - 1, 9))
+            G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.EndsWith("كالا و محصول"))
+            Assert.True(G.FinishEditing())
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
+        Return True
+    End Function
+
+    ' The stock account (and the counter account, when given) of category Cat typed on its row of "معرفي طبقه" and saved.
+    Friend Shared Sub Accounted(ByVal Cat As Integer, ByVal Ast As String, ByVal DivAst As String)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
+            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = CStr(Cat))
+            BuyConfigJobsTests.Typed(G, R, 3, Ast)
+            If DivAst <> "" Then BuyConfigJobsTests.Typed(G, R, 4, DivAst)
+            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
+    ' Receipt (RDType 1) or delivery (2) type No (Desc) of class Cls entered on 014's "تنظيم انواع رسيد /تحويل" unless it is there; with Base, based on delivery type Base.
+    Friend Shared Sub TypeEntered(ByVal RDType As Integer, ByVal No As Integer, ByVal Desc As String, ByVal Cls As Integer, Optional ByVal Base As Integer = 0)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From GoodRDType Where RDType = " & RDType & " And RecDlvType = " & No)) > 0 Then Return
+        AssetJobsTests.Screen("پيكربندي", "تنظيم انواع رسيد /تحويل", Sub(F)
+            AssetJobsTests.Click(F, "cmdNewRD")
+            AssetJobsTests.Box(Of RadioButton)(F, "_optRDType_" & RDType - 1).Checked = True
+            Dim Code = AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvType")
+            Code.Text = CStr(No)
+            Members.Invoke(Code, "OnValidating", New ComponentModel.CancelEventArgs)
+            AssetJobsTests.Box(Of TextBox)(F, "txtRecDlvTypeDesc").Text = Desc
+            AssetJobsTests.Box(Of TextBox)(F, "txtRDClassCode").Text = CStr(Cls)
+            If Base <> 0 Then
+                AssetJobsTests.Box(Of CheckBox)(F, "chkBaseFlagRD").Checked = True
+                AssetJobsTests.Box(Of RadioButton)(F, "_optBaseTypeClass_1").Checked = True
+                AssetJobsTests.Box(Of TextBox)(F, "txtBaseTypeNoRD").Text = CStr(Base)
+            End If
+            Assert.Contains("ثبت شد", Dialogs.Answering(Sub() AssetJobsTests.Click(F, "cmdSaveRD")))
+        End Sub)
+    End Sub
+
+    ' Subsidiary account Code (Desc) added under total Total of the first subgroup on 006's "فرم معرفي حسابها" unless it is there.
+    Friend Shared Sub AccountEntered(ByVal Total As Integer, ByVal Code As Integer, ByVal Desc As String)
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = " & Code)) > 0 Then Return
+        MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
+            Dim D = CType(F, Sale.frmAccDefinition)
+            Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = CStr(Total)), 0)
+            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                 A.txtAstAccCode.Text = CStr(Code) : A.txtAstAccDesc.Text = Desc
+                                                                                                 A.cmdSave.PerformClick()
+                                                                                             End Sub))
+        End Sub)
     End Sub
 
     ' Deletes the vouchers issued for the receipts/deliveries FirstNo.. (so the year's accounts are left as they were).
@@ -197,12 +264,14 @@ Public Class InvAccCostingTests
     ' year's last day and comes into 1406 on its first (the stock moves with them); a second transfer is refused; delete takes both back.
     <Fact>
     Public Sub YearEndTransferCarriesTheStockIntoTheNextYearOnce()
-        Ui.Run(Sub()
-                   Seed(9714, 97131)
-                   SQLLib.ExecuteX("Insert Into A_FinancYearInf (FinancYear, StartDocNo, EndDocNo, CloseDocNo, StartDate, EndDate, FinancRow, closeFlag) Values (N'1406', 0, 0, 0, 20455, 20819, 1406, 0)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (1, 106, N'رسيد انتقالي', 6)" &
-                                   " Insert Into GoodRDType (RDType, RecDlvType, RecDlvTypeDsc, RDClassCode) Values (2, 206, N'تحويل انتقالي', 6)")
-               End Sub)
+        Ui.Run(Sub() Seed(9714, 97131))
+        MaliJobsTests.FromRibbon("تعريف سال مالي", Sub(F)
+            Dim Y = CType(F, Mali.frmAccFinYear)
+            Y.dcmFinancYear.Text = "1406" : Members.Invoke(Y.dcmFinancYear, "OnLeave", EventArgs.Empty)
+            Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, MaliJobsTests.Yes(Sub() Y.cmdSave.PerformClick()))
+        End Sub)
+        TypeEntered(1, 106, "رسيد انتقالي", 6)
+        TypeEntered(2, 206, "تحويل انتقالي", 6)
         Dim Moved As Func(Of String, String) = Function(Year) String.Join(" ", SQLLib.SelectX("Select D.Amount, D.Price, H.StrDate From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.TypeNo In (106, 206) And D.FinancYear = N'" & Year & "' And D.GoodCode = N'9714-1'").Rows.Cast(Of DataRow).Select(Function(R) String.Join("/", R.ItemArray)))
         Dim Stock As Func(Of String, Double) = Function(Year) CDbl(TestDb.Scalar("Select IsNull(Sum(Stock), 0) From GoodStock Where FinancYear = N'" & Year & "' And InvCode = 1 And GoodCode = N'9714-1'"))
         Dim S As Double = Stock("1405")
@@ -266,11 +335,9 @@ Public Class InvAccCostingTests
     ' the fix listed on the delete screen is deleted with its voucher.
     <Fact>
     Public Sub DiscrepancyWithinTheToleranceIsPostedAndItsFixDeleted()
-        Ui.Run(Sub()
-                   SQLLib.ExecuteX("If Not Exists (Select * From A_AstAccIdent Where AstAccCode = 11102) Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11102, N'موجودي مواد', 111)" &
-                                   " If Not Exists (Select * From A_AstAccIdent Where AstAccCode = 11302) Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Values (11302, N'مغايرت انبار', 113)")
-                   Seed(9716, 97151, "11102, 11302")
-               End Sub)
+        AccountEntered(111, 11102, "موجودي مواد")
+        AccountEntered(113, 11302, "مغايرت انبار")
+        Ui.Run(Sub() Seed(9716, 97151, "11102, 11302"))
         Dim Lines As Func(Of String) = Function() String.Join(" ", SQLLib.SelectX("Select AstAccCode, DebtPrice, CredPrice From A_AccDocItems Where AstAccCode In (11102, 11302) Order By idRow").Rows.Cast(Of DataRow).
                                                        Select(Function(R) R(0) & ":" & CDec(R(1)) & "/" & CDec(R(2))))
         Try
