@@ -80,14 +80,7 @@ Public Class SalaryJobsTests
             If Lines("Select 1 From A_DetailAccIdent Where DetailAccCode = " & P.Split(" "c)(0)).Length = 0 Then ZenriRiaJobs5Tests.Account(3, CInt(P.Split(" "c)(0)), P.Substring(5))
         Next
         For Each B In {"انواع حكم|2|استخدام", "شناسايي مشاغل|4|كارمند"}
-            If Lines("Select 1 From P_Base Where BaseType = " & B.Split("|"c)(1) & " And BaseCode = 9950").Length > 0 Then Continue For
-            OnScreen("حقوق و دستمزد", B.Split("|"c)(0), Sub(F)
-                                                            Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
-                                                            Click(F, "_Command1_3")
-                                                            TypeCell(G, G.Rows - 1, 0, "9950")
-                                                            TypeCell(G, G.Rows - 1, 1, B.Split("|"c)(2))
-                                                            Click(F, "_Command1_1")
-                                                        End Sub)
+            If Lines("Select 1 From P_Base Where BaseType = " & B.Split("|"c)(1) & " And BaseCode = 9950").Length = 0 Then Based(B.Split("|"c)(0), "9950", B.Split("|"c)(2))
         Next
         If Lines("Select 1 From P_Chart Where DepCode = 9950").Length = 0 Then OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), "9950", "اداري", New List(Of String)))
         If Held(0) <> Entered(0) Then
@@ -150,11 +143,72 @@ Public Class SalaryJobsTests
         Entered = Enumerable.Range(0, 4).Select(Held).ToArray
     End Sub
 
+    ' Row Code (Desc, and a shift's bounds) added to the base list of the ribbon button (Salary's frmBases) and saved.
+    Friend Shared Sub Based(ByVal Button As String, ByVal Code As String, ByVal Desc As String, ByVal ParamArray Bounds() As String)
+        OnScreen("حقوق و دستمزد", Button, Sub(F)
+                                              Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                              Click(F, "_Command1_3")
+                                              TypeCell(G, G.Rows - 1, 0, Code)
+                                              TypeCell(G, G.Rows - 1, 1, Desc)
+                                              For I = 0 To Bounds.Length - 1
+                                                  TypeCell(G, G.Rows - 1, 2 + I, Bounds(I))
+                                              Next
+                                              Click(F, "_Command1_1")
+                                          End Sub)
+    End Sub
+
+    ' The staff files of the codes, each called up (or begun) on مشخصات پرسنل, typed into by Act and saved.
+    Friend Shared Sub Filed(ByVal Act As Action(Of Form, Integer), ByVal ParamArray Pcodes() As Integer)
+        OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
+                                                       For Each P In Pcodes
+                                                           Click(F, "m_new")
+                                                           Enter(F, "Pcode", CStr(P))
+                                                           Act(F, P)
+                                                           Click(F, "m_Save")
+                                                       Next
+                                                   End Sub)
+    End Sub
+
+    ' Bank 9951 (Desc) entered on بانكها and chosen in the files of 9951 and 9952.
+    Friend Shared Sub Banked(ByVal Desc As String)
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951")
+        Based("بانكها", "9951", Desc)
+        Dim Id = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951"))
+        Filed(Sub(F, P) CType(Box(F, "BankCode"), ComboBox).SelectedValue = Id, 9951, 9952)
+    End Sub
+
+    ' Work of the payroll month typed on كاركرد پرسنل for each "code leave": the month's hours less the unpaid leave.
+    Friend Shared Sub Worked(ByVal ParamArray Leaves() As String)
+        OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
+                                              For Each A In Leaves
+                                                  Click(F, "m_new")
+                                                  Enter(F, "Pcode", A.Split(" "c)(0))
+                                                  Box(F, "VacNonS").Text = A.Split(" "c)(1)
+                                                  Members.Invoke(Box(F, "VacNonS"), "OnLeave", EventArgs.Empty)
+                                                  Click(F, "m_Save")
+                                              Next
+                                          End Sub)
+    End Sub
+
+    ' Non-continuous earnings of the month typed on مزاياي غيرمستمر, each "code item amount".
+    Friend Shared Sub Earned(ByVal Month As Integer, ByVal ParamArray Items() As String)
+        For Each I In Items
+            OnScreen("حقوق و دستمزد", "مزاياي غيرمستمر", Sub(F)
+                                                             CType(Box(F, "Moonth"), ComboBox).SelectedIndex = Month - 1
+                                                             CType(Box(F, "_pdtype_0"), RadioButton).Checked = True
+                                                             CType(Box(F, "PayDef"), ComboBox).SelectedValue = CInt(I.Split(" "c)(1))
+                                                             Enter(F, "pcode", I.Split(" "c)(0))
+                                                             Box(F, "Amount").Text = I.Split(" "c)(2)
+                                                             Click(F, "m_save")
+                                                         End Sub)
+        Next
+    End Sub
+
     ' A new employee is saved from the personnel file once the code is a staff detail account; a code that is not one is refused.
     <Fact>
     Public Sub PersonnelFileSavesANewEmployee()
-        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9953, 9959) Delete From A_DetailAccIdent Where DetailAccCode = 9953 " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9953, N'حسن كريمي', 3)")
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9953, 9959) Delete From A_DetailAccIdent Where DetailAccCode = 9953")
+        ZenriRiaJobs5Tests.Account(3, 9953, "حسن كريمي")
         Dim Texts = OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
                                                                    Click(F, "m_new")
                                                                    Enter(F, "Pcode", "9959")
@@ -173,7 +227,7 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub PayrollRunWritesPayslips()
         TwoEmployees()
-        SQLLib.ExecuteX("Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 1, 227.334) Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9952, 1405, 1, 113.667)")
+        Worked("9951 0", "9952 113.667")
         Try
             Dim Texts = OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save"))
             Assert.Contains("محاسبات با موفقيت انجام شد ", Texts)
@@ -188,7 +242,8 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub PayrollRunStopsOnAnEmployeeWithoutOrder()
         TwoEmployees()
-        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CalcMonth = 2 Where Pcode = 9952 Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9952, 1405, 1, 100)")
+        Worked("9952 127.334")
+        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CalcMonth = 2 Where Pcode = 9952")
         Try
             Dim Listed As String = ""
             Dim Texts = OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Dialogs.Answering(Of Form)(Sub() Click(F, "m_save"), Sub(D)
@@ -222,7 +277,7 @@ Public Class SalaryJobsTests
     End Sub
 
     ' Clicks the tree node and picks "new" from its menu; the unit dialog gets the code and description (first, if asked, none) and OK.
-    Private Shared Sub NewUnit(ByVal F As Form, ByVal Node As TreeNode, ByVal Code As String, ByVal Desc As String, ByVal Texts As List(Of String), Optional ByVal EmptyFirst As Boolean = False)
+    Friend Shared Sub NewUnit(ByVal F As Form, ByVal Node As TreeNode, ByVal Code As String, ByVal Desc As String, ByVal Texts As List(Of String), Optional ByVal EmptyFirst As Boolean = False)
         Dim Tree = CType(Box(F, "TreeView1"), TreeView)
         Members.Invoke(Tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0))
         Dim Tries = 0
@@ -283,9 +338,9 @@ Public Class SalaryJobsTests
         TwoEmployees()
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "salaryDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)
-        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك ملي') " &
-                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
-                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9951, N'1001', 88700000) Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9952, N'1002', 27900000)")
+        Banked("بانك ملي")
+        ' The month's payslips as a payroll run leaves them (a run's output; no screen types them).
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9951, N'1001', 88700000) Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 3, 9952, N'1002', 27900000)")
         Try
             Dim Texts = OnScreen("حقوق و دستمزد", "ديسك بانك ملي", Sub(F)
                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 2
@@ -634,8 +689,14 @@ Public Class SalaryJobsTests
     ' Separation: an employee is separated with a cause, date and month (a year left at 0 is refused first), then the separation is undone.
     <Fact>
     Public Sub SeparationIsRecordedAndUndone()
-        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9956 Insert Into P_Personel (Pcode, Fname, Lname, IdNo, EmpType) Values (9956, N'سارا', N'مرادي', N'', 1) " &
-                        "Delete From P_Base Where BaseType = 3 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (3, 9956, N'استعفا')")
+        SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9956 Delete From P_Base Where BaseType = 3 And BaseCode = 9956")
+        If Lines("Select 1 From A_DetailAccIdent Where DetailAccCode = 9956").Length = 0 Then ZenriRiaJobs5Tests.Account(3, 9956, "سارا مرادي")
+        Filed(Sub(F, P)
+                  Box(F, "Fname").Text = "سارا"
+                  Box(F, "Lname").Text = "مرادي"
+                  CType(Box(F, "EmpType"), ComboBox).SelectedIndex = 1
+              End Sub, 9956)
+        Based("علل انفصال", "9956", "استعفا")
         Dim Cause = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 3 And BaseCode = 9956"))
         Dim Texts = OnScreen("حقوق و دستمزد", "انفصال از خدمت", Sub(F)
                                                                  Enter(F, "Pcode", "9956")
@@ -815,7 +876,7 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub AnnualRaiseMakesDraftOrders()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Insert Into P_Base (BaseType, BaseCode, BaseDesc) Select 2, 9954, N'استخدام' Where Not Exists (Select 1 From P_Base Where BaseType = 2)")
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder")
         Try
             Dim Texts = OnScreen("پرسنلي", "افزايش سنواتي حقوق", Sub(F)
                                                                   Box(F, "IncRate").Text = "10"
@@ -836,9 +897,16 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub PayrollReportsPreviewTheMonthsRows()
         TwoEmployees()
+        OnScreen("حقوق و دستمزد", "محاسبه مساعده كاركنان", Sub(F)
+                                                               Box(F, "yeeaar").Text = "1405"
+                                                               CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 9
+                                                               Box(F, "Text1").Text = "5"
+                                                               Click(F, "m_save")
+                                                           End Sub)
+        Earned(10, "9951 2 3000000")
+        ' Month 10's payslip and work as its payroll run leaves them (a run's output; the work sheet takes the payroll month only, here 1).
         SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9951, 0, N'1001', 100000000, 88700000) " &
-                        "Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 10, 220) Insert Into P_Advance (Yeeaar, Moonth, Pcode, Advance) Values (1405, 10, 9951, 5000000) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 10, 9951, 0, 2, 3000000)")
+                        "Insert Into P_Action (Pcode, Yeeaar, Moonth, [Work]) Values (9951, 1405, 10, 220)")
         Try
             For Each R In {"ليست حقوق و مزايا|report2", "ليست پرداخت حقوق|report3", "كاركرد پرسنل|report6", "گزارش مزايا و كسور غير مستمر|report13",
                            "ليست مساعده كاركنان|report14", "گزارش پرداخت حقوق|report30", "گزارش پرداخت بانك جهت ديسك|report31"}
@@ -909,9 +977,9 @@ Public Class SalaryJobsTests
         TwoEmployees()
         Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "salaryBank" & Process.GetCurrentProcess.Id & ".xls")
         IO.File.WriteAllBytes(File, New Byte() {})
-        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك تجارت') " &
-                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
-                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 11, 9951, N'1001', 88700000)")
+        Banked("بانك تجارت")
+        ' The month's payslip as a payroll run leaves it (a run's output; no screen types it).
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, Account, NetPay) Values (1405, 11, 9951, N'1001', 88700000)")
         Try
             OnScreen("حقوق و دستمزد", "ديسك بانك تجارت", Sub(F)
                                                           CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 10
