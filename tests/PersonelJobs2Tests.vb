@@ -14,9 +14,13 @@ Public Class PersonelJobs2Tests
     Public Sub RankOrdersMakeADraftForEachTickedEmployee()
         TwoEmployees()
         SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_IncOrder Delete From P_BaseRate Where [Group] = 9957 Insert Into P_BaseRate ([Group], DaySalary, BasePrc, rtbPrice) Values (9957, 3000000, 0, 40000) " &
-                        "Delete From P_Base Where BaseType = 2 And BaseCode = 9958 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9958, N'ترفيع رتبه') " &
-                        "Update P_SalaryOrderLast Set EmpLevel = 3, [Group] = 9957, Sal4 = 500 Where Pcode In (9951, 9952) Update P_Personel Set EmpType = 0 Where Pcode = 9951 " &
-                        "Update P_Personel Set rtbDate = " & DateConvert.DtoN("1400/01/01") & ", rtbOverMonth = 0 Where Pcode In (9951, 9952)")
+                        "Delete From P_Base Where BaseType = 2 And BaseCode = 9958 Update P_SalaryOrderLast Set EmpLevel = 3, [Group] = 9957, Sal4 = 500 Where Pcode In (9951, 9952)")
+        Based("انواع حكم", "9958", "ترفيع رتبه")
+        Filed(Sub(F, P)
+                  If P = 9951 Then CType(Box(F, "EmpType"), ComboBox).SelectedIndex = 0
+                  Box(F, "rtbDate").Text = "1400/01/01"
+                  Box(F, "rtbOver").Text = "0"
+              End Sub, 9951, 9952)
         Dim IdBase = TestDb.Scalar("Select idBase From P_Base Where BaseType = 2 And BaseCode = 9958")
         Try
             Dim Texts = OnScreen("پرسنلي", "فرم چک کردن مازاد رتبه پرسنل", Sub(F)

@@ -16,8 +16,9 @@ Public Class PersonelJobs3Tests
         OrderBases(9956)
         SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9957 Delete From P_SalaryOrderLast Where Pcode = 9957 Delete From P_ActionShifts Where PCode In (9956, 9957) " &
             "Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (9957, N'سارا', N'كريمي', 0, 0, 1) Delete From P_Base Where BaseType = 21 And BaseCode In (9956, 9957) " &
-            "Insert Into P_Base (BaseType, BaseCode, BaseDesc, MinVal, Maxval) Values (21, 9956, N'صبح', 7, 15) Insert Into P_Base (BaseType, BaseCode, BaseDesc, MinVal, Maxval) Values (21, 9957, N'عصر', 15, 23) " &
             "Update P_Personel Set ShiftTemp = 9956 Where Pcode In (9956, 9957) Delete From Inventory Where InvCode = 94")
+        Based("شيفت", "9956", "صبح", "7", "15")
+        Based("شيفت", "9957", "عصر", "15", "23")
         OnScreen("حقوق و دستمزد", "حكم قطعي", Sub(F)
                                                   TypeOrder(F, "9956")
                                                   TypeOrder(F, "9957")

@@ -11,8 +11,8 @@ Public Class PersonelJobs4Tests
     ' One staff file saved, then New empties the code box, so the code typed next is the second employee's alone, and he is saved too.
     <Fact>
     Public Sub NewAfterASaveTakesTheNextEmployeesCode()
-        SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9961, N'علي رضايي', 3) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9962, N'مريم احمدي', 3)")
+        ZenriRiaJobs5Tests.Account(3, 9961, "علي رضايي")
+        ZenriRiaJobs5Tests.Account(3, 9962, "مريم احمدي")
         Dim Code As String = Nothing, Desc As String = Nothing
         Dim Texts = OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
                                                                    Enter(F, "Pcode", "9961")

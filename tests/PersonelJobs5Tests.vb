@@ -12,8 +12,8 @@ Public Class PersonelJobs5Tests
     ' the list's highlighted row follows the navigator: the last saved, then the one before after "<".
     <Fact>
     Public Sub SavedStaffJoinTheList()
-        SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9961, N'علي رضايي', 3) " &
-                        "Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9962, N'مريم احمدي', 3)")
+        ZenriRiaJobs5Tests.Account(3, 9961, "علي رضايي")
+        ZenriRiaJobs5Tests.Account(3, 9962, "مريم احمدي")
         Dim Shown As String() = Nothing
         OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
                                                        For Each P In {"9961 علي رضايي", "9962 مريم احمدي"}
@@ -37,7 +37,7 @@ Public Class PersonelJobs5Tests
     ' A staff file saved, then on the screen opened again called up by its code and deleted: the list reads P_Personel again and no longer holds it, and its count follows.
     <Fact>
     Public Sub DeletedStaffLeaveTheList()
-        SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9963, N'رضا كريمي', 3)")
+        ZenriRiaJobs5Tests.Account(3, 9963, "رضا كريمي")
         Dim Shown As String() = Nothing
         OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
                                                        Enter(F, "Pcode", "9963")

@@ -34,7 +34,8 @@ Public Class PersonelJobsTests
     <Fact>
     Public Sub AutomaticOrdersTakeTheStaffRangeChosen()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا')")
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956")
+        Based("انواع حكم", "9956", "ارتقا")
         Try
             Dim Texts = OnScreen("پرسنلي", "توليد خودكار احكام", Sub(F)
                                                                  CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956
@@ -155,8 +156,10 @@ Public Class PersonelJobsTests
     <Fact>
     Public Sub DraftsAreApprovedButForAMonthAlreadyPaid()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا') " &
-                        "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9952, 0, N'1002', 60000000, 54000000)")
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956")
+        Based("انواع حكم", "9956", "ارتقا")
+        ' 9952's payslip of 1405/10 as its payroll run leaves it (a run's output; no screen types it).
+        SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, Account, GrossPay, NetPay) Values (1405, 10, 9952, 0, N'1002', 60000000, 54000000)")
         Try
             OnScreen("پرسنلي", "توليد خودكار احكام", Sub(F)
                                                      CType(Box(F, "OrderType"), ComboBox).SelectedValue = 9956

@@ -24,11 +24,28 @@ Public Class SalaryJobs2Tests
     ' The month's two payslips (1405/9) of TwoEmployees' staff, with the identity data the tax and insurance disks read, as the personnel file stores it.
     Private Shared Sub TwoPayslips()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 9 Delete From P_Base Where BaseType = 7 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (7, 9951, N'ليسانس') " &
-            "Update P_Personel Set Pname = N'حسن', IdNo = N'12', BPlace = N'تهران', IdPlace = N'تهران', BDatestr = N'1370/01/01', EmployDatestr = N'1400/01/01', InsurNo = N'111', JobInit = N'2411', NationalID = N'001234567' + Cast(Pcode - 9950 As nvarchar(1)), " &
-            "idGradCode = (Select idBase From P_Base Where BaseType = 7 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
+        Identified(True)
+        ' The payslips as a payroll run leaves them (a run's output; no screen types them).
+        SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 9 " &
             "Insert Into P_Fish (Yeeaar, Moonth, Pcode, InsurBranch, WorkDays, FixSalary, WorkPay, OverPay, NightPay, FridayPay, NCIn, GrossPay, InsIncome, EmpIns, BossIns, IdelIns, TaxIncome, Tax, NetPay) Values (1405, 9, 9951, 1, 30, 100000000, 100000000, 0, 0, 0, 0, 100000000, 100000000, 7000000, 20000000, 3000000, 93000000, 4300000, 88700000) " &
             "Insert Into P_Fish (Yeeaar, Moonth, Pcode, InsurBranch, WorkDays, FixSalary, WorkPay, OverPay, NightPay, FridayPay, NCIn, GrossPay, InsIncome, EmpIns, BossIns, IdelIns, TaxIncome, Tax, NetPay) Values (1405, 9, 9952, 1, 15, 60000000, 30000000, 0, 0, 0, 0, 30000000, 30000000, 2100000, 6000000, 900000, 27900000, 0, 27900000)")
+    End Sub
+
+    ' The identity data the tax and insurance disks read, typed into the files of 9951 and 9952 (the degree entered on انواع مدارك تحصيلي),
+    ' with an insurance number and job where Insured.
+    Friend Shared Sub Identified(ByVal Insured As Boolean)
+        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 7 And BaseCode = 9951")
+        Based("انواع مدارك تحصيلي", "9951", "ليسانس")
+        Dim Degree = CInt(TestDb.Scalar("Select idBase From P_Base Where BaseType = 7 And BaseCode = 9951"))
+        Filed(Sub(F, P)
+                  For Each B In {"Pname حسن", "IdNo 12", "BPlace تهران", "IdPlace تهران", "Bdate 1370/01/01", "EmployDate 1400/01/01", "NationalID 001234567" & (P - 9950)}
+                      Box(F, B.Split(" "c)(0)).Text = B.Split(" "c)(1)
+                  Next
+                  If Insured Then Box(F, "InsurNo").Text = "111"
+                  CType(Box(F, "dbcGrad"), ComboBox).SelectedValue = Degree
+              End Sub, 9951, 9952)
+        ' The insurance job code: P_Tab_Job, the list the file's job box offers, has no screen and no rows on a fresh database.
+        If Insured Then SQLLib.ExecuteX("Update P_Personel Set JobInit = N'2411' Where Pcode In (9951, 9952)")
     End Sub
 
     ' The tax disk refuses a month whose staff lack a national ID (listed in frmOrderTest); once given, it writes the staff (WP), the payslips (WH) and
@@ -36,7 +53,7 @@ Public Class SalaryJobs2Tests
     <Fact>
     Public Sub TaxDiskWritesTheStaffPayslipsAndSummary()
         TwoPayslips()
-        SQLLib.ExecuteX("Update P_Personel Set NationalID = N'123' Where Pcode = 9952")
+        Filed(Sub(F, P) Box(F, "NationalID").Text = "123", 9952)
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "taxDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)
         Try
@@ -195,10 +212,12 @@ Public Class SalaryJobs2Tests
     <Fact>
     Public Sub ShiftPlanIsLoadedEditedAndSaved()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_ActionShifts Where PCode In (9951, 9952) Delete From P_Base Where BaseType = 21 And BaseCode In (9951, 9952) " &
-                        "Insert Into P_Base (BaseType, BaseCode, BaseDesc, MinVal, Maxval) Values (21, 9951, N'صبح', 7, 15) Insert Into P_Base (BaseType, BaseCode, BaseDesc, MinVal, Maxval) Values (21, 9952, N'عصر', 15, 23) " &
-                        "Delete From P_Chart Where DepCode = 9951 Insert Into P_Chart (DepCode, DepDesc) Values (9951, N'توليد') Update P_Personel Set ShiftTemp = 9951 Where Pcode = 9951 " &
-                        "Update P_SalaryOrderLast Set CostCode = (Select DetailCode From Inventory Where InvCode = 1), DepId = (Select DepId From P_Chart Where DepCode = 9951) Where Pcode = 9951")
+        SQLLib.ExecuteX("Delete From P_ActionShifts Where PCode In (9951, 9952) Delete From P_Base Where BaseType = 21 And BaseCode In (9951, 9952) Delete From P_Chart Where DepCode = 9951")
+        Based("شيفت", "9951", "صبح", "7", "15")
+        Based("شيفت", "9952", "عصر", "15", "23")
+        OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), "9951", "توليد", New List(Of String)))
+        Filed(Sub(F, P) CType(Box(F, "ShiftTemp"), ComboBox).SelectedValue = 9951, 9951)
+        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CostCode = (Select DetailCode From Inventory Where InvCode = 1), DepId = (Select DepId From P_Chart Where DepCode = 9951) Where Pcode = 9951")
         Try
             Dim Shown As String() = Nothing
             Dim Texts = OnScreen("پرسنلي", "مدیریت شیفت پرسنل", Sub(F)
@@ -225,7 +244,10 @@ Public Class SalaryJobs2Tests
     <Fact>
     Public Sub RankCheckListsTheStaffDueARank()
         TwoEmployees()
-        SQLLib.ExecuteX("Update P_Personel Set rtbDate = " & DateConvert.DtoN("1400/01/01") & ", rtbOverMonth = 12 Where Pcode = 9951 Update P_Personel Set rtbDate = " & DateConvert.DtoN("1405/01/01") & " Where Pcode = 9952")
+        Filed(Sub(F, P)
+                  Box(F, "rtbDate").Text = If(P = 9951, "1400/01/01", "1405/01/01")
+                  Box(F, "rtbOver").Text = If(P = 9951, "12", "")
+              End Sub, 9951, 9952)
         Try
             Dim Listed As String() = Nothing
             OnScreen("پرسنلي", "فرم چک کردن مازاد رتبه پرسنل", Sub(F)
@@ -246,7 +268,8 @@ Public Class SalaryJobs2Tests
     <Fact>
     Public Sub AutomaticOrdersMakeDraftsOnceOnly()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9956, N'ارتقا')")
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_Base Where BaseType = 2 And BaseCode = 9956")
+        Based("انواع حكم", "9956", "ارتقا")
         Try
             Dim Listed As New List(Of String), Said As New List(Of String)
             Dim Act = Sub(F As Form)

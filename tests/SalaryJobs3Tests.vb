@@ -13,9 +13,7 @@ Public Class SalaryJobs3Tests
     <Fact>
     Public Sub TaxDiskWritesTheBonusFiles()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 7 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (7, 9951, N'ليسانس') " &
-            "Update P_Personel Set Pname = N'حسن', IdNo = N'12', BPlace = N'تهران', IdPlace = N'تهران', BDatestr = N'1370/01/01', EmployDatestr = N'1400/01/01', NationalID = N'001234567' + Cast(Pcode - 9950 As nvarchar(1)), " &
-            "idGradCode = (Select idBase From P_Base Where BaseType = 7 And BaseCode = 9951) Where Pcode In (9951, 9952)")
+        SalaryJobs2Tests.Identified(False)
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "taxGiftDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)
         Try
@@ -64,8 +62,11 @@ Public Class SalaryJobs3Tests
     <Fact>
     Public Sub AnnualRaiseAndRankCheckTakeTheSavedCalcMonth()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Insert Into P_Base (BaseType, BaseCode, BaseDesc) Select 2, 9954, N'استخدام' Where Not Exists (Select 1 From P_Base Where BaseType = 2) " &
-                        "Update P_SalaryOrderLast Set EmpLevel = 3 Where Pcode = 9951 Update P_Personel Set rtbDate = " & DateConvert.DtoN("1400/01/01") & ", rtbOverMonth = 12 Where Pcode = 9951")
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Update P_SalaryOrderLast Set EmpLevel = 3 Where Pcode = 9951")
+        Filed(Sub(F, P)
+                  Box(F, "rtbDate").Text = "1400/01/01"
+                  Box(F, "rtbOver").Text = "12"
+              End Sub, 9951)
         Try
             Dim Raise = Sub(Rate As String) OnScreen("پرسنلي", "افزايش سنواتي حقوق", Sub(F)
                                                                                         If Rate = "10" Then Box(F, "CalcDate").Text = "1405/02"
@@ -103,11 +104,8 @@ Public Class SalaryJobs3Tests
         TwoEmployees()
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "ncDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)
-        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك ملي') " &
-                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 2, 9951, 0, 2, 5000000) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 2, 9952, 0, 2, 3000000) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 2, 9952, 0, 1, 7000000)")
+        Banked("بانك ملي")
+        Earned(2, "9951 2 5000000", "9952 2 3000000", "9952 1 7000000")
         Try
             Dim Texts = OnScreen("حقوق و دستمزد", "ديسك بانك ملي - اقلام غيرمستمر", Sub(F)
                                                                                     Box(F, "TxtYeeaar").Text = "1405"

@@ -59,10 +59,8 @@ Public Class SalaryJobs4Tests
         TwoEmployees()
         Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "ncBank" & Process.GetCurrentProcess.Id & ".xls")
         IO.File.WriteAllBytes(File, New Byte() {})
-        SQLLib.ExecuteX("Delete From P_Base Where BaseType = 9 And BaseCode = 9951 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (9, 9951, N'بانك تجارت') " &
-                        "Update P_Personel Set idBankCode = (Select idBase From P_Base Where BaseType = 9 And BaseCode = 9951) Where Pcode In (9951, 9952) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 4, 9951, 0, 2, 5000000) " &
-                        "Insert Into P_NCPayDef (Yeeaar, Moonth, PCode, PDType, PDCode, InAmount) Values (1405, 4, 9952, 0, 1, 7000000)")
+        Banked("بانك تجارت")
+        Earned(4, "9951 2 5000000", "9952 1 7000000")
         Try
             OnScreen("حقوق و دستمزد", "ديسك بانك تجارت - اقلام غيرمستمر", Sub(F)
                                                                                CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 3
