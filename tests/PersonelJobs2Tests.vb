@@ -13,7 +13,16 @@ Public Class PersonelJobs2Tests
     <Fact>
     Public Sub RankOrdersMakeADraftForEachTickedEmployee()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_IncOrder Delete From P_BaseRate Where [Group] = 9957 Insert Into P_BaseRate ([Group], DaySalary, BasePrc, rtbPrice) Values (9957, 3000000, 0, 40000) " &
+        SQLLib.ExecuteX("Delete From P_BaseRate Where [Group] = 9957")
+        OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
+                                                       Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                       Click(F, "_Command1_3")
+                                                       For Each C In {"3 9957", "2 3000000", "1 0", "0 40000"}
+                                                           TypeCell(G, G.Rows - 1, CInt(C.Split(" "c)(0)), C.Split(" "c)(1))
+                                                       Next
+                                                       Click(F, "_Command1_1")
+                                                   End Sub)
+        SQLLib.ExecuteX("Delete From P_PreSalaryOrder Delete From P_IncOrder " &
                         "Delete From P_Base Where BaseType = 2 And BaseCode = 9958 Update P_SalaryOrderLast Set EmpLevel = 3, [Group] = 9957, Sal4 = 500 Where Pcode In (9951, 9952)")
         Based("انواع حكم", "9958", "ترفيع رتبه")
         Filed(Sub(F, P)

@@ -100,6 +100,7 @@ Public Class SalaryJobs2Tests
     <Fact>
     Public Sub InsuranceDiskChecksTheInsuranceNumbersAndReachesTheDbfFiles()
         TwoPayslips()
+        ' No insurance number: the file screen saves an empty one as '0', which the disk's check passes.
         SQLLib.ExecuteX("Update P_Personel Set InsurNo = Null Where Pcode = 9952")
         Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "insDisk" & Process.GetCurrentProcess.Id)
         IO.Directory.CreateDirectory(Dir)

@@ -79,10 +79,7 @@ Public Class SalaryJobsTests
         For Each P In {"9951 علي رضايي", "9952 مريم احمدي"}
             If Lines("Select 1 From A_DetailAccIdent Where DetailAccCode = " & P.Split(" "c)(0)).Length = 0 Then ZenriRiaJobs5Tests.Account(3, CInt(P.Split(" "c)(0)), P.Substring(5))
         Next
-        For Each B In {"انواع حكم|2|استخدام", "شناسايي مشاغل|4|كارمند"}
-            If Lines("Select 1 From P_Base Where BaseType = " & B.Split("|"c)(1) & " And BaseCode = 9950").Length = 0 Then Based(B.Split("|"c)(0), "9950", B.Split("|"c)(2))
-        Next
-        If Lines("Select 1 From P_Chart Where DepCode = 9950").Length = 0 Then OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), "9950", "اداري", New List(Of String)))
+        OrderNames("9950", "كارمند", "اداري")
         If Held(0) <> Entered(0) Then
             SQLLib.ExecuteX("Delete From P_Personel Where Pcode In (9951, 9952)")
             OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
@@ -141,6 +138,14 @@ Public Class SalaryJobsTests
         End If
         Assert.Equal({"9951 1 1 1001 80000000 20000000 1405 1", "9952 0 1 1002 60000000 0 1405 1"}, Lines("Select P.Pcode, IsAdvance, EmpType, Account, Sal1, Sal2, CalcYear, CalcMonth From P_Personel P Join P_SalaryOrderLast O On O.Pcode = P.Pcode Where P.Pcode In (9951, 9952) Order By P.Pcode"))
         Entered = Enumerable.Range(0, 4).Select(Held).ToArray
+    End Sub
+
+    ' The order type, job and unit of the code an order names, entered where missing on انواع حكم, شناسايي مشاغل and ساختار سازماني.
+    Private Shared Sub OrderNames(ByVal Code As String, ByVal Job As String, ByVal Unit As String)
+        For Each B In {"انواع حكم|2|استخدام", "شناسايي مشاغل|4|" & Job}
+            If Lines("Select 1 From P_Base Where BaseType = " & B.Split("|"c)(1) & " And BaseCode = " & Code).Length = 0 Then Based(B.Split("|"c)(0), Code, B.Split("|"c)(2))
+        Next
+        If Lines("Select 1 From P_Chart Where DepCode = " & Code).Length = 0 Then OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), Code, Unit, New List(Of String)))
     End Sub
 
     ' Row Code (Desc, and a shift's bounds) added to the base list of the ribbon button (Salary's frmBases) and saved.
@@ -360,9 +365,8 @@ Public Class SalaryJobsTests
     ' A person without order, and the order type, job, unit and cost centre an order names (entered on their own screens).
     Friend Shared Sub OrderBases(ByVal Pcode As Integer)
         SQLLib.ExecuteX("Delete From P_Personel Where Pcode = " & Pcode & " Delete From P_SalaryOrderLast Where Pcode = " & Pcode & " Delete From P_PreSalaryOrder Where Pcode = " & Pcode &
-            " Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (" & Pcode & ", N'رضا', N'نوري', 0, 0, 1) " &
-            "Delete From P_Base Where BaseType In (2, 4) And BaseCode = 9954 Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (2, 9954, N'استخدام') " &
-            "Insert Into P_Base (BaseType, BaseCode, BaseDesc) Values (4, 9954, N'حسابدار') Delete From P_Chart Where DepCode = 9954 Insert Into P_Chart (DepCode, DepDesc) Values (9954, N'مالي')")
+            " Insert Into P_Personel (Pcode, Fname, Lname, TaxType, InsurType, EmpType) Values (" & Pcode & ", N'رضا', N'نوري', 0, 0, 1)")
+        OrderNames("9954", "حسابدار", "مالي")
         If CInt(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode = 9954")) = 0 Then FreshDbJobsTests.NewClass(9954, "مراكز هزينه", 7, 9954, "اداري")
     End Sub
 
@@ -1014,7 +1018,16 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub BonusRowIsCorrected()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405 Insert Into P_PGift (Yeeaar, Moonth, Pcode, ActDay, FixSalary, Gift3, NTax, Tax, GiftPay) Values (1405, 12, 9951, 365, 100000000, 200000000, 100000000, 10000000, 190000000)")
+        SQLLib.ExecuteX("Delete From P_PGift Where Yeeaar = 1405")
+        OnScreen("حقوق و دستمزد", "محاسبه عيدي", Sub(F)
+                                                 Box(F, "yeeaar").Text = "1405"
+                                                 CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 11
+                                                 CType(Box(F, "OptAll"), RadioButton).Checked = True
+                                                 CType(Box(F, "OptCalcTypeEmp"), RadioButton).Checked = True
+                                                 Box(F, "MaxGift").Text = "0"
+                                                 Box(F, "MaxTax").Text = "100000000"
+                                                 Click(F, "m_save")
+                                             End Sub, True)
         Try
             Dim Texts = OnScreen("حقوق و دستمزد", "فرم اصلاح عيدي", Sub(F)
                                                                  CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 11
@@ -1034,7 +1047,17 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub SeveranceRowIsCorrected()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6 Insert Into P_BuyCost (Yeeaar, Moonth, Pcode, ActDay, FixSalary, CostAmount) Values (1405, 6, 9952, 365, 60000000, 60000000)")
+        SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6")
+        OnScreen("حقوق و دستمزد", "اصلاح اطلاعات مالياتي", Sub(F)
+                                                                Enter(F, "Pcode", "9952")
+                                                                Box(F, "txtTotalWork").Text = "2676.91"
+                                                                Click(F, "cmdsave")
+                                                            End Sub)
+        OnScreen("حقوق و دستمزد", "محاسبه بازخريد سنوات گروهي", Sub(F)
+                                                                    Box(F, "Yeeaar").Text = "1405"
+                                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 5
+                                                                    Click(F, "m_save")
+                                                                End Sub, True)
         Try
             OnScreen("حقوق و دستمزد", "فرم اصلاح بازخريد خدمت گروهي", Sub(F)
                                                                           Box(F, "txtFinancyear").Text = "1405"
