@@ -137,10 +137,15 @@ Public Class SalaryJobs2Tests
     <Fact>
     Public Sub AdvanceVoucherScreenWritesTheVoucher()
         TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_Advance Where Yeeaar = 1405 And Moonth = 3 Insert Into P_Advance (Yeeaar, Moonth, Pcode, Advance, AstAccCred) Values (1405, 3, 9951, 6000000, 31101) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 11401, N'مساعده كاركنان', 114 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 11401) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
-                        "Update P_Constant Set AstAdvance = 11401, AstCredAdvance = 31101")
+        Charted("11401|مساعده كاركنان|114|مساعده|11", "31101|حقوق پرداختني|311|حقوق پرداختني|32")
+        SQLLib.ExecuteX("Delete From P_Advance Where Yeeaar = 1405 And Moonth = 3 Update P_Constant Set AstAdvance = 11401, AstCredAdvance = 31101")
+        OnScreen("حقوق و دستمزد", "محاسبه مساعده كاركنان", Sub(F)
+                                                               Box(F, "yeeaar").Text = "1405"
+                                                               CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 2
+                                                               Box(F, "Text1").Text = "6"
+                                                               Box(F, "AstAccCred").Text = "31101"
+                                                               Click(F, "m_save")
+                                                           End Sub)
         Try
             Dim Texts = OnScreen("حقوق و دستمزد", "صدور سند حسابداري مساعده", Sub(F)
                                                                              Box(F, "Yeeaar").Text = "1405"

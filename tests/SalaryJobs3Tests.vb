@@ -129,9 +129,9 @@ Public Class SalaryJobs3Tests
     <Fact>
     Public Sub SeveranceVoucherFromTheVoucherScreen()
         TwoEmployees()
-        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31102, N'بازخريد پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31102) " &
-                        "Update A_AstAccIdent Set AccCondition = 1 Where AstAccCode In (81101, 31102) Update p_DSalaryAcc1 Set Ast = 81101 Where FName = N'CostAmount'")
+        Charted("31102|بازخريد پرداختني|311|حقوق پرداختني|32")
+        ' 014's debit accounts by SQL (typed on their list, the payroll vouchers stopped: see SalaryJobsTests.VoucherAccounts).
+        SQLLib.ExecuteX("Update p_DSalaryAcc1 Set Ast = 81101 Where FName = N'CostAmount'")
         OnScreen("حقوق و دستمزد", "اصلاح اطلاعات مالياتي", Sub(F)
                                                                 Enter(F, "Pcode", "9952")
                                                                 Box(F, "txtTotalWork").Text = "2676.91"

@@ -13,9 +13,9 @@ Public Class SalaryJobs5Tests
     <Fact>
     Public Sub SalaryVoucherCreditLinesNameTheirField()
         TwoEmployees()
-        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
-                        "Update p_DSalaryAcc1 Set Ast = 81101, DescR = N'هزينه حقوق' Where AstGroupCode = 1")
+        Charted("31101|حقوق پرداختني|311|حقوق پرداختني|32")
+        ' 014's debit accounts by SQL (typed on their list, the payroll vouchers stopped: see SalaryJobsTests.VoucherAccounts).
+        SQLLib.ExecuteX("Update p_DSalaryAcc1 Set Ast = 81101, DescR = N'هزينه حقوق' Where AstGroupCode = 1")
         Worked("9951 0", "9952 113.667")
         Assert.Contains("محاسبات با موفقيت انجام شد ", OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save")))
         Assert.Equal({"ثبت انجام شد"}, OnScreen("پيكربندي", "سند حقوق- حساب بستانكار", Sub(F)

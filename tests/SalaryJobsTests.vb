@@ -148,6 +148,34 @@ Public Class SalaryJobsTests
         If Lines("Select 1 From P_Chart Where DepCode = " & Code).Length = 0 Then OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), Code, Unit, New List(Of String)))
     End Sub
 
+    ' Detail accounts "code|name|total|total's name|subgroup" entered where missing on 006's account tree (نمودار درختي حسابها), right-clicked
+    ' as the user does: the total under its subgroup where it is missing too, then the account under the total.
+    Friend Shared Sub Charted(ByVal ParamArray Accounts() As String)
+        MainTests.FromRibbon("فروش", "نمودار درختي حسابها", Sub(F)
+                                                               Dim T = CType(F, Sale.frmAccTree)
+                                                               Dim Picked = Sub(Key As String, Item As ToolStripMenuItem, Code As String, Desc As String)
+                                                                                Dim N = T.TreeView1.Nodes.Find(Key, True)(0)
+                                                                                N.EnsureVisible()
+                                                                                Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+                                                                                Dialogs.Answering(Of Form)(Sub() Item.PerformClick(), Sub(D)
+                                                                                                                                         Box(D, If(Key.StartsWith("T"), "txtAstAccCode", "txtTotalAccCode")).Text = Code
+                                                                                                                                         Box(D, If(Key.StartsWith("T"), "txtAstAccDesc", "txtTotalAccDesc")).Text = Desc
+                                                                                                                                         If Key.StartsWith("T") Then Yes(Sub()
+                                                                                                                                                                            CType(Box(D, "chkDetailCode2"), CheckBox).Checked = True
+                                                                                                                                                                            CType(Box(D, "chkDetailCode3"), CheckBox).Checked = True
+                                                                                                                                                                        End Sub)
+                                                                                                                                         Click(D, "cmdSave")
+                                                                                                                                         If D.Visible Then D.Close()
+                                                                                                                                     End Sub)
+                                                                            End Sub
+                                                               For Each A In Accounts.Select(Function(X) X.Split("|"c))
+                                                                   If Lines("Select 1 From A_AstAccIdent Where AstAccCode = " & A(0)).Length > 0 Then Continue For
+                                                                   If Lines("Select 1 From A_TotalAccIdent Where TotalAccCode = " & A(2)).Length = 0 Then Picked("SG" & A(4), T.mInsertTotal, A(2), A(3))
+                                                                   Picked("T" & A(2), T.mInsertAst, A(0), A(1))
+                                                               Next
+                                                           End Sub)
+    End Sub
+
     ' Row Code (Desc, and a shift's bounds) added to the base list of the ribbon button (Salary's frmBases) and saved.
     Friend Shared Sub Based(ByVal Button As String, ByVal Code As String, ByVal Desc As String, ByVal ParamArray Bounds() As String)
         OnScreen("حقوق و دستمزد", Button, Sub(F)
@@ -487,13 +515,11 @@ Public Class SalaryJobsTests
         End Try
     End Sub
 
-    ' Accounts the payroll vouchers post to: expense 81101 for the bonus, severance and leave debits (014's salary voucher accounts), pay 31101, tax 31201.
+    ' Accounts the payroll vouchers post to: expense 81101 (seeded) for the bonus, severance and leave debits, pay 31101, tax 31201 (entered on
+    ' the account tree), set as 014's salary voucher accounts by SQL: typed on its two lists, the vouchers stopped with an error dialog (open).
     Private Shared Sub VoucherAccounts()
-        SQLLib.ExecuteX("Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 81101, N'هزينه حقوق', 811 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 81101) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31101, N'حقوق پرداختني', 311 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31101) " &
-                        "Insert Into A_AstAccIdent (AstAccCode, AstAccDesc, TotalAccCode) Select 31201, N'بيمه و ماليات پرداختني', 312 Where Not Exists (Select 1 From A_AstAccIdent Where AstAccCode = 31201) " &
-                        "Update A_AstAccIdent Set AccCondition = 1 Where AstAccCode In (81101, 31101, 31201) " &
-                        "Update p_DSalaryAcc1 Set Ast = 81101 Where FName In (N'Gift3', N'CostAmount', N'RVacPrice') Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax' Update p_DSalaryAcc2 Set Ast = 31101 Where FName = N'NetPay'")
+        Charted("31101|حقوق پرداختني|311|حقوق پرداختني|32", "31201|بيمه و ماليات پرداختني|312|بيمه و ماليات پرداختني|32")
+        SQLLib.ExecuteX("Update p_DSalaryAcc1 Set Ast = 81101 Where FName In (N'Gift3', N'CostAmount', N'RVacPrice') Update p_DSalaryAcc2 Set Ast = 31201 Where FName = N'Tax' Update p_DSalaryAcc2 Set Ast = 31101 Where FName = N'NetPay'")
     End Sub
 
     ' The lines of the voucher the rows of Table for the month point to, with the employees' own lines and the debit and credit totals.
