@@ -342,6 +342,7 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub PayslipReportPreviewsTheMonthsSlips()
         TwoEmployees()
+        ' The month's payslips as a payroll run leaves them (a run's output; no screen types them).
         SQLLib.ExecuteX("Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, GrossPay, NetPay) Values (1405, 2, 9951, 0, 100000000, 88700000) " &
                         "Insert Into P_Fish (Yeeaar, Moonth, Pcode, CostCode, GrossPay, NetPay) Values (1405, 2, 9952, 0, 30000000, 27900000)")
         Try
