@@ -217,6 +217,13 @@ INSERT INTO I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag)
 SELECT i.SysCode, i.UserTypeCode, v.InvCode, 0 FROM inserted i CROSS JOIN Inventory v
 WHERE NOT EXISTS (SELECT 1 FROM I_UserTypeInvAllow a WHERE a.SysCode = i.SysCode AND a.UserTypeCode = i.UserTypeCode AND a.InvCode = v.InvCode)
 GO
+-- Likewise a warehouse/branch added (frmInv) gets a row, not allowed, for each user type.
+CREATE TRIGGER I_trInventoryUserTypeInvAllow ON Inventory AFTER INSERT
+AS
+INSERT INTO I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag)
+SELECT t.SysCode, t.UserTypeCode, i.InvCode, 0 FROM inserted i CROSS JOIN Z_UserType t
+WHERE NOT EXISTS (SELECT 1 FROM I_UserTypeInvAllow a WHERE a.SysCode = t.SysCode AND a.UserTypeCode = t.UserTypeCode AND a.InvCode = i.InvCode)
+GO
 -- Each user type against each detail-account class (frmUserTypeDetailClassAllow): OldExists is set where the pair has its row (updated), else it is inserted.
 CREATE VIEW I_vwUserTypeDetailClassAllow
 AS

@@ -367,25 +367,28 @@ Public Class ConfigJobsTests
             IO.File.Delete(File)
         End Try
     End Sub
-    ' A user type added has each warehouse/branch listed, not allowed; the central warehouse ticked for it on the list is saved, and its user then
-    ' logs in with that branch.
+    ' A user type added has each warehouse/branch listed, not allowed, and so has a warehouse added after it (on معرفي شعبه /انبار); both ticked
+    ' for it on the list are saved, and its user then logs in with them.
     <Fact>
     Public Sub WarehouseTickedForAUserTypeLetsItsUserLogIn()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode = 95 Delete From Z_Users Where UserCode = 95 Delete From I_UserTypeInvAllow Where UserTypeCode = 94 Delete From Z_UserType Where UserTypeCode = 94" &
+                   SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode = 95 Delete From Z_Users Where UserCode = 95 Delete From I_UserTypeInvAllow Where UserTypeCode = 94 Or InvCode = 76 Delete From Z_UserType Where UserTypeCode = 94 Delete From Inventory Where InvCode = 76" &
                                    " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (95, N'انباردار شعبه', N'test95', N'')" &
                                    " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 94, N'انباردار')" &
                                    " Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 94, 95)")
                End Sub)
+        InvAccJobsTests.WarehouseEntered(76, "انبار شعبه")
         AssetJobsTests.Screen("پيكربندي", "انبارهاي مجاز انواع كاربر", Sub(F)
             Dim G = Grid(F, "vsfGoodList")
-            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "94" AndAlso G.get_TextMatrix(X, 4) = "1" AndAlso G.get_TextMatrix(X, 6) = "3")
-            Assert.Equal("انباردار False انبار مركزي", G.get_TextMatrix(R, 2) & " " & G.get_TextMatrix(R, 3) & " " & G.get_TextMatrix(R, 5))
-            BuyConfigJobsTests.Typed(G, R, 3, "True")
+            For Each W In {"1 انبار مركزي", "76 انبار شعبه"}
+                Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "94" AndAlso G.get_TextMatrix(X, 4) = W.Split(" "c)(0) AndAlso G.get_TextMatrix(X, 6) = "3")
+                Assert.Equal("انباردار False " & W.Substring(W.IndexOf(" ") + 1), G.get_TextMatrix(R, 2) & " " & G.get_TextMatrix(R, 3) & " " & G.get_TextMatrix(R, 5))
+                BuyConfigJobsTests.Typed(G, R, 3, "True")
+            Next
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
         End Sub)
-        Assert.Equal("1", BuyConfigJobsTests.Rows("Select InvCode From I_UserTypeInvAllow Where SysCode = 3 And UserTypeCode = 94 And AllowFlag = 1"))
+        Assert.Equal("1 | 76", BuyConfigJobsTests.Rows("Select InvCode From I_UserTypeInvAllow Where SysCode = 3 And UserTypeCode = 94 And AllowFlag = 1 Order By InvCode"))
         Ui.Run(Sub()
                    InvAcc.DevTools.CloseConnection()
                    Pub1.SystemID = 3
@@ -394,7 +397,7 @@ Public Class ConfigJobsTests
                    Dim Result As Short
                    Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
                    Assert.Equal(1S, Result)
-                   Assert.Equal("1", String.Join(" ", Pub1.ABranch.Rows.Cast(Of DataRow).Select(Function(X) CStr(X("InvCode")))))
+                   Assert.Equal("1 76", String.Join(" ", Pub1.ABranch.Rows.Cast(Of DataRow).Select(Function(X) CStr(X("InvCode")))))
                    InvAcc.DevTools.CloseConnection()
                    TestDb.LoggedIn()
                End Sub)

@@ -196,16 +196,16 @@ Public Class InvAccJobs5Tests
             Assert.Equal("2026/03/21", D.maskDate.Text)
         End Sub)
     End Sub
-    ' A warehouse code typed into the receipt's code box chooses that warehouse when the box is left; an unknown code empties the box.
+    ' A warehouse saved on "معرفي شعبه /انبار" is offered on the receipt: its code typed into the receipt's code box chooses it when the box is
+    ' left; an unknown code empties the box.
     <Fact>
     Public Sub WarehouseCodeTypedOnTheReceiptChoosesTheWarehouse()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From I_UserTypeInvAllow Where InvCode = 75 Delete From Inventory Where InvCode = 75" &
-                                   " Insert Into Inventory (InvCode, InvName, InvType) Values (75, N'انبار دوم', 1)" &
-                                   " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 75, AllowFlag From I_UserTypeInvAllow Where InvCode = 1")
-                   DevTools.CloseConnection()
+                   SQLLib.ExecuteX("Delete From I_UserTypeInvAllow Where InvCode = 75 Delete From Inventory Where InvCode = 75")
                End Sub)
+        InvAccJobsTests.WarehouseEntered(75, "انبار دوم")
+        Ui.Run(Sub() DevTools.CloseConnection()) ' the program reads its warehouses as it logs in (ABranch)
         Try
             MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
                 Dim G = CType(F, frmGoodInOut)

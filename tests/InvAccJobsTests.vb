@@ -182,6 +182,20 @@ Public Class InvAccJobsTests
         SQLLib.ExecuteX("Delete From GoodCategory Where CatCode = 93")
     End Sub
 
+    ' A warehouse (detail 1001, the first class) saved on "معرفي شعبه /انبار".
+    Friend Shared Sub WarehouseEntered(ByVal Code As Short, ByVal Name As String)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي شعبه /انبار", Sub(F)
+            Dim W = CType(F, frmInv)
+            W.cmdIns.PerformClick()
+            W.InvCode.Text = CStr(Code)
+            W.InvName.Text = Name
+            W.DetailCode.Text = "1001"
+            W.txtSharePer.Text = "0"
+            W.CmbInvClass.SelectedIndex = 0
+            Assert.Empty(Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
     ' A new warehouse typed on the warehouses screen is saved; one without a name is refused.
     <Fact>
     Public Sub NewWarehouseIsSavedAndOneWithoutNameIsRefused()

@@ -10,18 +10,16 @@ Public Class StocktakingTests
         End Get
     End Property
 
-    ' Warehouse 74 with its stock of goods ST1 and ST2 (entered on معرفي كالا); Tagged adds tags 1 and 2 of month 12 for them on their screens (Tags;
-    ' dated 1405/12/20 when Dated). SQL: a warehouse added on معرفي شعبه /انبار gets no I_UserTypeInvAllow row (Z_trUserTypeInvAllow adds them for new
-    ' user types only), so 014's انبارهاي مجاز انواع كاربر cannot allow it; the stock goes in without receipts, as the tests count the warehouse's receipts.
+    ' Warehouse 74 (entered on معرفي شعبه /انبار) with its stock of goods ST1 and ST2 (entered on معرفي كالا); Tagged adds tags 1 and 2 of month 12 for
+    ' them on their screens (Tags; dated 1405/12/20 when Dated). SQL: the stock goes in without receipts, as the tests count the warehouse's receipts.
     Friend Shared Sub Seed(ByVal Tagged As Boolean, Optional ByVal Dated As Boolean = False)
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Clean()
                    InvAccJobsTests.GoodEntered("ST1", "كالا شمارش1", 1)
                    InvAccJobsTests.GoodEntered("ST2", "كالا شمارش2", 1)
-                   SQLLib.ExecuteX("Insert Into Inventory (InvCode, InvName, InvType) Values (74, N'انبار شمارش', 1)" &
-                                   " Insert Into I_UserTypeInvAllow (SysCode, UserTypeCode, InvCode, AllowFlag) Select SysCode, UserTypeCode, 74, AllowFlag From I_UserTypeInvAllow Where InvCode = 1" &
-                                   " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'" & Year & "', 5)" &
+                   InvAccJobsTests.WarehouseEntered(74, "انبار شمارش")
+                   SQLLib.ExecuteX("Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST1', 0, N'" & Year & "', 5)" &
                                    " Insert Into GoodStock (FinancYear, InvCode, GoodCode, BatchNo, BatchYear, Stock) Values (N'" & Year & "', 74, N'ST2', 0, N'" & Year & "', 7)")
                End Sub)
         If Tagged Then Tags(74, 12, If(Dated, "1405/12/20", ""))
