@@ -24,20 +24,23 @@ Public Class InvAccCostingTests
         Next
     End Sub
 
-    ' Category Cat (Name, of the class "كالا و محصول"; stock and counter accounts typed when given) entered on "معرفي طبقه" unless it is there; whether it was.
-    Friend Shared Function CategoryEntered(ByVal Cat As Integer, ByVal Name As String, ByVal ParamArray Accounts As String()) As Boolean
+    ' Category Cat (Name, of the class "كالا و محصول", or of the type Kind picked from the type cell's list when given; stock and counter accounts
+    ' typed when given) entered on "معرفي طبقه" unless it is there; whether it was.
+    Friend Shared Function CategoryEntered(ByVal Cat As Integer, ByVal Name As String, Optional ByVal Accounts As String() = Nothing, Optional ByVal Kind As String = Nothing) As Boolean
         If CInt(TestDb.Scalar("Select Count(*) From GoodCategory Where CatCode = " & Cat)) > 0 Then Return False
         MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
             Dim C = CType(F, frmCategory), G = C.VSCATEGORY
-            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
-            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, CStr(Cat))
-            BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
-            For I = 0 To Accounts.Length - 1
-                BuyConfigJobsTests.Typed(G, G.Rows - 1, 3 + I, Accounts(I))
-            Next
-            Assert.True(G.StartEditing(G.Rows - 1, 9))
-            G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.EndsWith("كالا و محصول"))
-            Assert.True(G.FinishEditing())
+            Assert.Empty(Dialogs.Answering(Sub()
+                                               C.cmdNew.PerformClick()
+                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, CStr(Cat))
+                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
+                                               For I = 0 To If(Accounts, {}).Length - 1
+                                                   BuyConfigJobsTests.Typed(G, G.Rows - 1, 3 + I, Accounts(I))
+                                               Next
+                                               Assert.True(G.StartEditing(G.Rows - 1, If(Kind Is Nothing, 9, 8)))
+                                               G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.Contains(If(Kind, "كالا و محصول")))
+                                               Assert.True(G.FinishEditing())
+                                           End Sub))
             Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
         End Sub)
         Return True

@@ -73,7 +73,7 @@ Public Class InvSaleJobs6Tests
     <Fact>
     Public Sub UnitPricingListsTheGoodsOfTheCategoryPickedOrTyped()
         InvSaleJobsTests.DetailGroup("9333", "همكاران")
-        InvSaleJobsTests.Category("9333", "لوازم يدكي")
+        InvAccCostingTests.CategoryEntered(9333, "لوازم يدكي")
         MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
             Dim G = CType(F, InvAcc.frmGood)
             G.cmbCatCode.SelectedValue = 9333

@@ -108,7 +108,7 @@ Public Class InvSaleJobsTests
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From Good Where GoodCode = N'S9171' Delete From GoodCategory Where CatCode = 9171")
                End Sub)
-        Category("9171", "خدمات فني", "خدمات")
+        InvAccCostingTests.CategoryEntered(9171, "خدمات فني", Kind:="خدمات")
         MainTests.FromRibbon("انبار", "معرفي خدمات",
                              Sub(F)
                                  Dim Code = C(F, "GoodCode")
@@ -286,24 +286,6 @@ Public Class InvSaleJobsTests
                                                                                                                          End Sub, Sub(Ex) Failed = Ex)))
         End Sub)
         If Failed IsNot Nothing Then Throw Failed
-    End Sub
-
-    ' A goods category typed into a new row of "معرفي طبقه" (its type picked from the type cell's list when Kind is given) and saved.
-    Friend Shared Sub Category(ByVal Code As String, ByVal Name As String, Optional ByVal Kind As String = Nothing)
-        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
-            Dim K = CType(F, InvAcc.frmCategory), G = K.VSCATEGORY
-            Assert.Empty(Dialogs.Answering(Sub()
-                                               K.cmdNew.PerformClick()
-                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, Code)
-                                               BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, Name)
-                                               If Kind IsNot Nothing Then
-                                                   Assert.True(G.StartEditing(G.Rows - 1, 8))
-                                                   G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.Contains(Kind))
-                                                   Assert.True(G.FinishEditing())
-                                               End If
-                                           End Sub))
-            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() K.cmdSave.PerformClick()))
-        End Sub)
     End Sub
 
     ' Sets ("code name") typed into the blank row of "معرفي مجموعه ها": the code inserts the set, the name is kept as the user moves on to the new blank row.
