@@ -78,13 +78,21 @@ Public Class InvAccCostingTests
         End Sub)
     End Sub
 
-    ' Subsidiary account Code (Desc) added under total Total of the first subgroup on 006's "فرم معرفي حسابها" unless it is there.
-    Friend Shared Sub AccountEntered(ByVal Total As Integer, ByVal Code As Integer, ByVal Desc As String)
+    ' Subsidiary account Code (Desc) added under total Total of the first subgroup on 006's "فرم معرفي حسابها" unless it is there; with NewTotal, the total
+    ' itself is added first under the first subgroup, also named Desc (its nature: credit).
+    Friend Shared Sub AccountEntered(ByVal Total As Integer, ByVal Code As Integer, ByVal Desc As String, Optional ByVal NewTotal As Boolean = False)
         Ui.Run(AddressOf TestDb.LoggedIn)
         If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = " & Code)) > 0 Then Return
         MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
             Dim D = CType(F, Sale.frmAccDefinition)
             Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
+            If NewTotal Then
+                Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
+                                                                                                      T.txtTotalAccCode.Text = CStr(Total) : T.txtTotalAccDesc.Text = Desc
+                                                                                                      T.AccNature(1).Checked = True
+                                                                                                      T.cmdSave.PerformClick()
+                                                                                                  End Sub))
+            End If
             D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = CStr(Total)), 0)
             Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
                                                                                                  A.txtAstAccCode.Text = CStr(Code) : A.txtAstAccDesc.Text = Desc

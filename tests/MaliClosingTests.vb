@@ -6,7 +6,7 @@ Public Class MaliClosingTests
     Public Sub New()
         Ui.Run(AddressOf TestDb.LoggedIn)
         ' The retained earnings' accounts 311/31101, added on "فرم معرفي حسابها".
-        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 31101")) = 0 Then MaliJobsTests.Accounts("311", "31101", "سود و زيان انباشته")
+        InvAccCostingTests.AccountEntered(311, 31101, "سود و زيان انباشته", True)
         ' No screen writes z_config.CloseAst (014's settings have no box for it).
         Ui.Run(Sub() SQLLib.ExecuteX("Update Z_Config Set CloseAst = 31101"))
         ' The cash sale, typed once on "صدور سند" (its accounts ask for a detail: the warehouses' class allowed on 014 first).

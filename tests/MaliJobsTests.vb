@@ -94,24 +94,6 @@ Public Class MaliJobsTests
         Return No
     End Function
 
-    ' Total account Total and its subsidiary Ast, both named Desc, added under the first subgroup on "فرم معرفي حسابها" (the total's nature: credit).
-    Friend Shared Sub Accounts(ByVal Total As String, ByVal Ast As String, ByVal Desc As String)
-        MainTests.FromRibbon("فروش", "فرم معرفي حسابها", Sub(F)
-            Dim D = CType(F, Sale.frmAccDefinition)
-            Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
-            Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
-                                                                                                  T.txtTotalAccCode.Text = Total : T.txtTotalAccDesc.Text = Desc
-                                                                                                  T.AccNature(1).Checked = True
-                                                                                                  T.cmdSave.PerformClick()
-                                                                                              End Sub))
-            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = Total), 0)
-            Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
-                                                                                                A.txtAstAccCode.Text = Ast : A.txtAstAccDesc.Text = Desc
-                                                                                                A.cmdSave.PerformClick()
-                                                                                            End Sub))
-        End Sub)
-    End Sub
-
     Private Shared Function Lines(ByVal No As Integer) As String()
         Return SQLLib.SelectX("Select AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow").Rows.Cast(Of DataRow).
                Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2) & " " & Val(CStr(R(3))) & " " & Val(CStr(R(4))))).ToArray()
@@ -468,7 +450,7 @@ Public Class MaliJobsTests
     <Fact>
     Public Sub AccumulatedProfitAndLossVoucherCarriesTheBalance()
         TwoVouchers()
-        If CInt(TestDb.Scalar("Select Count(*) From A_AstAccIdent Where AstAccCode = 39901")) = 0 Then Accounts("399", "39901", "سود و زيان انباشته")
+        InvAccCostingTests.AccountEntered(399, 39901, "سود و زيان انباشته", True)
         Dim No As Integer = 0
         Try
             FromRibbon("سند سود و زيان انباشته", Sub(F)
