@@ -20,8 +20,8 @@ Public Class AssetImportDataTests
                 Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "BTNSave")))
             Next
         End Sub)
-        AssetJobs4Tests.Voucher("رسيد انبار", "96010001", "2", "")
-        Dim D = {AssetJobs4Tests.Voucher("حواله انبار", "96010001", "1", ""), AssetJobs4Tests.Voucher("حواله انبار", "96010001", "1", "")}
+        GoodInOutTests.Entered("رسيد انبار", "", "96010001", "2")
+        Dim D = {GoodInOutTests.Entered("حواله انبار", "", "96010001", "1"), GoodInOutTests.Entered("حواله انبار", "", "96010001", "1")}
         AssetJobsTests.Screen("اموال", "ورود مشخصات اموال و دارایی", Sub(F)
             Dim Prop = Function(N As String) F.GetType.GetProperty(N, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(F)
             Dim G = CType(Prop("EqGrid"), DevExpress.XtraGrid.Views.Grid.GridView)

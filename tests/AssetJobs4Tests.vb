@@ -23,34 +23,12 @@ Public Class AssetJobs4Tests
         Return BuyConfigJobsTests.Rows(Sql)
     End Function
 
-    ' A voucher of warehouse 1 made on 013's receipt (delivery) screen with lines (good, quantity, unit price; price "" leaves it unpriced); returns its number.
-    Friend Shared Function Voucher(ByVal Button As String, ByVal ParamArray Lines As String()) As String
-        Dim No = ""
-        MainTests.FromRibbon("حسابداري انبار", Button, Sub(F)
-            Dim G = CType(F, InvAcc.frmGoodInOut)
-            AssetJobsTests.Shown(Sub() G.cmdNew.PerformClick())
-            For I = 0 To Lines.Length - 1 Step 3
-                For Each C In {5, 13, 15}
-                    Dim V = Lines(I + {5, 13, 15}.ToList.IndexOf(C))
-                    If V = "" Then Continue For
-                    G.vsfGoodList.Select(I \ 3 + 1, C)
-                    If G.vsfGoodList.Editor Is Nothing Then G.vsfGoodList.StartEditing(I \ 3 + 1, C)
-                    G.vsfGoodList.EditText = V
-                    G.vsfGoodList.FinishEditing()
-                Next
-            Next
-            Assert.Empty(AssetJobsTests.Shown(Sub() G.cmdSave.PerformClick()))
-            No = G.mseRDNo.Text.Trim
-        End Sub)
-        Return No
-    End Function
-
     ' A receipt of two computers priced and a printer not priced yet (no purchase invoice) is listed on the receipts' import screen, one row per unit
     ' on the next plates; all three moved to the destination (the columns it lacks hidden) and taken in: the computers become assets in the warehouse, the printer (pink) is not saved.
     ' Loaded again, only the printer is left.
     <Fact>
     Public Sub ReceiptUnitsAreTakenInAsAssetsOnNewPlates()
-        Dim RNo = Voucher("رسيد انبار", "96010001", "2", "", "96010002", "1", "")
+        Dim RNo = GoodInOutTests.Entered("رسيد انبار", "", "96010001", "2", "96010002", "1")
         Assert.Equal("96010001 2 | 96010002 1", Rows("Select GoodCode, Amount From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And RDNo = " & RNo & " Order By ItemRow"))
         ' the computers' line priced as their purchase invoice prices it
         Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 15000000, Price = 30000000 Where RDType = 1 And FinancYear = N'1405' And RDNo = " & RNo & " And GoodCode = N'96010001'"))
@@ -82,8 +60,8 @@ Public Class AssetJobs4Tests
     ' one row per unit with their number; moved and taken in, the computer becomes an asset in use from the delivery's date, the printer (pink) is not saved.
     <Fact>
     Public Sub DeliveredUnitsAreTakenInAsAssetsInUse()
-        Voucher("رسيد انبار", "96010001", "1", "", "96010002", "1", "")
-        Dim DNo = Voucher("حواله انبار", "96010001", "1", "", "96010002", "1", "")
+        GoodInOutTests.Entered("رسيد انبار", "", "96010001", "1", "96010002", "1")
+        Dim DNo = GoodInOutTests.Entered("حواله انبار", "", "96010001", "1", "96010002", "1")
         Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRecDlv Set Fee = 12000000, Price = 12000000 Where RDType = 2 And FinancYear = N'1405' And RDNo = " & DNo & " And GoodCode = N'96010001'"))
         Dim Day = CStr(TestDb.Scalar("Select StrDate From GoodRecDlvH Where RDType = 2 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & DNo))
         AssetJobsTests.Screen("اموال", "مصرف از انبار", Sub(F)
@@ -105,8 +83,8 @@ Public Class AssetJobs4Tests
     ' With no goods category of class 4, the delivered computer's good added as an asset name on "ورود مشخصات اموال و دارایی" gives the screen's error list (no hang).
     <Fact>
     Public Sub DeliveredGoodWithNoAssetCategoryGivesTheScreensError()
-        Voucher("رسيد انبار", "96010001", "1", "")
-        Voucher("حواله انبار", "96010001", "1", "")
+        GoodInOutTests.Entered("رسيد انبار", "", "96010001", "1")
+        GoodInOutTests.Entered("حواله انبار", "", "96010001", "1")
         AssetJobsTests.Screen("اموال", "ورود مشخصات اموال و دارایی", Sub(F)
             CType(F.GetType.GetProperty("DtpToDate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), DevExpress.XtraBars.BarEditItem).EditValue = Pub1.curDate
             Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "ورود اطلاعات حواله های انبار")))

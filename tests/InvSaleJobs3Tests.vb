@@ -45,7 +45,7 @@ Public Class InvSaleJobs3Tests
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("I_spDeleteRecDlv N'1405', 1, 1, 9192")
                End Sub)
-        Dim RNo = AssetJobs4Tests.Voucher("رسيد انبار", "1002", "7", "")
+        Dim RNo = GoodInOutTests.Entered("رسيد انبار", "", "1002", "7")
         Dim Saved As List(Of String) = Nothing
         MainTests.FromRibbon("حسابداري انبار", "رسيد انبار",
                              Sub(F)

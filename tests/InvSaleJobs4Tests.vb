@@ -89,7 +89,7 @@ Public Class InvSaleJobs4Tests
                                                                          End Sub))
         End Sub)
         If Failed IsNot Nothing Then Throw Failed
-        Dim RNo = AssetJobs4Tests.Voucher("رسيد انبار", "Z9411", "5", "", "Z9411", "3", "")
+        Dim RNo = GoodInOutTests.Entered("رسيد انبار", "", "Z9411", "5", "Z9411", "3")
         Dim Lines As String() = Nothing, Saved As List(Of String) = Nothing
         MainTests.FromRibbon("انبار", "مدیریت مکان های کالا ...",
                              Sub(F)

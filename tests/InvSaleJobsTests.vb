@@ -658,7 +658,7 @@ Public Class InvSaleJobsTests
     <Fact>
     Public Sub StockDifferencesListTheGoodsWhoseStockDiffersFromTheirLines()
         Dim InOut As Double
-        AssetJobs4Tests.Voucher("رسيد انبار", "1002", "3", "")
+        GoodInOutTests.Entered("رسيد انبار", "", "1002", "3")
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    Dim Y = Pub1.objYear.Financyear
