@@ -3,6 +3,33 @@ Imports Xunit
 
 ' 014_Config ("پيكربندي"), rights given on the rights screen as the program then keeps them from the user who logs in.
 Public Class BuyConfigJobs3Tests
+    ' On "تعيين حقوق دسترسي ..." for system 3 and user type TypeCode, operation Op's row given the rights of the boxes Checks, and posted.
+    Private Shared Sub Granted(ByVal TypeCode As Integer, ByVal Op As String, ByVal ParamArray Checks As String())
+        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
+            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
+            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
+            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = TypeCode)
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
+            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
+            G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 0) = Op)
+            For Each Chk In Checks
+                Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, Chk), "OnClick", EventArgs.Empty)
+            Next
+            Assert.Equal({"تغييرات ثبت شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdPost")))
+        End Sub)
+    End Sub
+
+    ' The program's login (system 3) as User, with no message, let in.
+    Private Shared Sub LoggedInAs(ByVal User As String, ByVal Pass As String)
+        InvAcc.DevTools.CloseConnection()
+        Pub1.SystemID = 3
+        Pub1.objConnect.SetUserId = User
+        Pub1.objConnect.SetPass = Pass
+        Dim Result As Short
+        Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+        Assert.Equal(1S, Result)
+    End Sub
+
     ' A user type given the right to read the goods list and not the warehouses list: its user, logged in, finds only the goods list in the
     ' report tree that the ribbon opens, and it opens.
     <Fact>
@@ -16,24 +43,9 @@ Public Class BuyConfigJobs3Tests
                                    " Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 96, 96)" &
                                    " Update I_UserTypeInvAllow Set AllowFlag = 1 Where SysCode = 3 And UserTypeCode = 96 And InvCode = 1")
                End Sub)
-        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
-            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
-            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
-            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = 96)
-            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
-            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
-            G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 0) = "9503001")
-            Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, "chkRead"), "OnClick", EventArgs.Empty)
-            Assert.Equal({"تغييرات ثبت شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdPost")))
-        End Sub)
+        Granted(96, "9503001", "chkRead")
         Ui.Run(Sub()
-                   InvAcc.DevTools.CloseConnection()
-                   Pub1.SystemID = 3
-                   Pub1.objConnect.SetUserId = "test96"
-                   Pub1.objConnect.SetPass = ""
-                   Dim Result As Short
-                   Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
-                   Assert.Equal(1S, Result)
+                   LoggedInAs("test96", "")
                    Dim M As New InvAcc.frmMain
                    Try
                        Dialogs.Answering(Sub() M.Show())
@@ -92,25 +104,9 @@ Public Class BuyConfigJobs3Tests
             BuyConfigJobsTests.Typed(G, Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "97" AndAlso G.get_TextMatrix(X, 4) = "1" AndAlso G.get_TextMatrix(X, 6) = "3"), 3, "True")
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
         End Sub)
-        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
-            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
-            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
-            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = 97)
-            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
-            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
-            G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 0) = "1")
-            For Each Chk In {"chkRead", "chkWrite"}
-                Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, Chk), "OnClick", EventArgs.Empty)
-            Next
-            Assert.Equal({"تغييرات ثبت شد."}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdPost")))
-        End Sub)
+        Granted(97, "1", "chkRead", "chkWrite")
         Ui.Run(Sub()
-                   InvAcc.DevTools.CloseConnection()
-                   Pub1.SystemID = 3
-                   Pub1.objConnect.SetUserId = "test97"
-                   Pub1.objConnect.SetPass = "pw97"
-                   Dim Result As Short
-                   Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
+                   LoggedInAs("test97", "pw97")
                    Dim M As New InvAcc.frmMain
                    Try
                        Dialogs.Answering(Sub() M.Show())
