@@ -107,27 +107,8 @@ Public Class FreshDbJobs2Tests
     ' "معرفي كالا" without a group; it is picked, priced, saved as a draft and applied.
     <Fact>
     Public Sub GoodWithoutAGroupIsPricedOnTheThreePriceCircular()
-        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه", Sub(F)
-            Dim C = CType(F, frmCategory), G = C.VSCATEGORY
-            Assert.Empty(Dialogs.Answering(Sub() C.cmdNew.PerformClick()))
-            BuyConfigJobsTests.Typed(G, G.Rows - 1, 1, "11")
-            BuyConfigJobsTests.Typed(G, G.Rows - 1, 2, "محصولات")
-            Assert.True(G.StartEditing(G.Rows - 1, 9))
-            G.ComboBoxEditor.SelectedIndex = G.ComboBoxEditor.Items.Cast(Of String).ToList.FindIndex(Function(I) I.EndsWith("كالا و محصول"))
-            Assert.True(G.FinishEditing())
-            Assert.Contains("تغييرات ذخيره شد", Dialogs.Answering(Sub() C.cmdSave.PerformClick()))
-        End Sub)
-        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
-            Dim G = CType(F, frmGood)
-            G.cmbCatCode.SelectedValue = 11
-            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
-            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
-            G.GoodCode.Text = "1102"
-            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
-            G._dcmCountunit_1.Text = "عدد"
-            G.GoodName.Text = "كالاي بي گروه"
-            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
-        End Sub)
+        InvAccCostingTests.CategoryEntered(11, "محصولات")
+        InvAccJobsTests.GoodEntered("1102", "كالاي بي گروه", 11)
         AssetJobsTests.Screen("خريد", "معرفی قیمت سه گانه کالا - ثبت و تایید پیش نویس", Sub(F)
             Dim C = CType(F, Buy.frmCircularPriceTemp)
             C.ToolStripNew.PerformClick()

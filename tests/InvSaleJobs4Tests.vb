@@ -62,16 +62,7 @@ Public Class InvSaleJobs4Tests
     <Fact>
     Public Sub ReceiptLinePlacedAtALocationIsSavedAndCountsInItsStock()
         ' the good on "معرفي كالا", two locations of warehouse 1 under its node of the locations tree, the receipt of two lines on "رسيد انبار"
-        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
-            Dim G = CType(F, InvAcc.frmGood)
-            G.cmbCatCode.SelectedValue = 1
-            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
-            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
-            G.GoodCode.Text = "Z9411"
-            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
-            G.GoodName.Text = "كالاي مكان" : G._dcmCountunit_1.Text = "عدد"
-            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
-        End Sub)
+        InvAccJobsTests.GoodEntered("Z9411", "كالاي مكان", 1)
         Dim Failed As Exception = Nothing, Names As New Queue(Of String())({({"L9411", "قفسه يك"}), ({"L9412", "قفسه دو"})})
         MainTests.FromRibbon("حسابداري انبار", "تعیین استقرار کالا در انبار", Sub(F)
             Dim T = CType(F, InvAcc.frmLocationTree)

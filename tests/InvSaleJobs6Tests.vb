@@ -74,16 +74,7 @@ Public Class InvSaleJobs6Tests
     Public Sub UnitPricingListsTheGoodsOfTheCategoryPickedOrTyped()
         InvSaleJobsTests.DetailGroup("9333", "همكاران")
         InvAccCostingTests.CategoryEntered(9333, "لوازم يدكي")
-        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
-            Dim G = CType(F, InvAcc.frmGood)
-            G.cmbCatCode.SelectedValue = 9333
-            Members.Invoke(G.cmbCatCode, "OnLeave", EventArgs.Empty)
-            Assert.Empty(Dialogs.Answering(Sub() G.Command1.PerformClick()))
-            G.GoodCode.Text = "9333"
-            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
-            G.GoodName.Text = "فيلتر روغن" : G._dcmCountunit_1.Text = "عدد"
-            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
-        End Sub)
+        InvAccJobsTests.GoodEntered("9333", "فيلتر روغن", 9333)
         MainTests.FromRibbon("فروش", "فرم قيمت گذاري جديد",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmUnitPricing), G = P.flxCredit
