@@ -20,7 +20,7 @@ Public Class BuyConfigJobs3Tests
     End Sub
 
     ' The program's login (system 3) as User, with no message, let in.
-    Private Shared Sub LoggedInAs(ByVal User As String, ByVal Pass As String)
+    Friend Shared Sub LoggedInAs(ByVal User As String, ByVal Pass As String)
         InvAcc.DevTools.CloseConnection()
         Pub1.SystemID = 3
         Pub1.objConnect.SetUserId = User

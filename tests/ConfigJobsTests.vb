@@ -390,13 +390,7 @@ Public Class ConfigJobsTests
         End Sub)
         Assert.Equal("1 | 76", BuyConfigJobsTests.Rows("Select InvCode From I_UserTypeInvAllow Where SysCode = 3 And UserTypeCode = 94 And AllowFlag = 1 Order By InvCode"))
         Ui.Run(Sub()
-                   InvAcc.DevTools.CloseConnection()
-                   Pub1.SystemID = 3
-                   Pub1.objConnect.SetUserId = "test95"
-                   Pub1.objConnect.SetPass = ""
-                   Dim Result As Short
-                   Assert.Empty(Dialogs.Answering(Sub() Result = InvAcc.DevTools.MakeConnection()))
-                   Assert.Equal(1S, Result)
+                   BuyConfigJobs3Tests.LoggedInAs("test95", "")
                    Assert.Equal("1 76", String.Join(" ", Pub1.ABranch.Rows.Cast(Of DataRow).Select(Function(X) CStr(X("InvCode")))))
                    InvAcc.DevTools.CloseConnection()
                    TestDb.LoggedIn()
