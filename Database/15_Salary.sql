@@ -349,7 +349,7 @@ BEGIN
 END
 GO
 -- Payroll of the month PF40_V1 offers, for everyone with work records: pay from the order in force
--- (hours over the month's hours), overtime/night/Friday/absence by the P_Constant coefficients,
+-- (the hours worked, on paid leave, on mission and absent over the month's hours; 004's sheet keeps them apart), overtime/night/Friday/absence by the P_Constant coefficients,
 -- non-continuous items, insurance by P_InsurTable, tax by the year's brackets, less the advance.
 CREATE PROCEDURE P_CalculateSalary
 AS
@@ -362,7 +362,7 @@ BEGIN
     INSERT INTO P_Fish (Yeeaar, Moonth, Pcode, OrderId, CostCode, DepId, AstGroupCode, idJobCode, Account, InsurBranch, TaxBranch,
                         FixSalary, WorkDays, WorkPay, OverPay, NightPay, FridayPay, AbsenceDed, NCIn, NCOut, Advance)
     SELECT @Y, @M, A.Pcode, O.OrderId, O.CostCode, O.DepId, O.AstGroupCode, O.idJobCode, P.Account, P.InsurBranch, P.TaxBranch,
-           S.Fix, A.[Work] * 30 / @H, S.Fix * A.[Work] / @H,
+           S.Fix, A.[Work] * 30 / @H, S.Fix * (A.[Work] + ISNULL(A.vacwiths, 0) + ISNULL(A.mision, 0) + ISNULL(A.absence, 0)) / @H,
            S.Fix / @H * ISNULL(A.[Over], 0) * ISNULL(C.CoeOver, 1.4),
            S.Fix / @H * ISNULL(A.night, 0) * ISNULL(C.CoeNight, 0.35),
            S.Fix / @H * ISNULL(A.Friday, 0) * ISNULL(C.CoeFriday, 0.4),
