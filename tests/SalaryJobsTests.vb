@@ -290,6 +290,31 @@ Public Class SalaryJobsTests
         End Try
     End Sub
 
+    ' The run pays the hours the work sheet keeps apart once each: worked, paid leave and mission paid, the absence paid and taken off again by
+    ' the seeded CoeAbsence 1. Half a month absent pays about half the month; 8 h paid leave and 8 h mission pay the whole order.
+    <Fact>
+    Public Sub PayrollRunTakesAbsenceOffOnceAndPaysLeaveAndMission()
+        TwoEmployees()
+        OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
+                                              For Each A In {"9951 113.667  ", "9952  8 8"}
+                                                  Click(F, "m_new")
+                                                  Enter(F, "Pcode", A.Split(" "c)(0))
+                                                  For I = 0 To 2
+                                                      Box(F, {"Absence", "VacWithS", "Mision"}(I)).Text = A.Split(" "c)(I + 1)
+                                                      Members.Invoke(Box(F, {"Absence", "VacWithS", "Mision"}(I)), "OnLeave", EventArgs.Empty)
+                                                  Next
+                                                  Click(F, "m_Save")
+                                              Next
+                                          End Sub)
+        Try
+            Assert.Contains("محاسبات با موفقيت انجام شد ", OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save")))
+            Assert.Equal({"9951 100000000 50000000 50000000", "9952 60000000 0 60000000"},
+                         Lines("Select Pcode, Round(WorkPay, 0), Round(AbsenceDed, 0), Round(GrossPay, 0) From P_Fish Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+        Finally
+            SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 1 Delete From P_Action Where Pcode In (9951, 9952) Update P_CalcMonth Set Yeeaar = 1404, Moonth = 12")
+        End Try
+    End Sub
+
     ' Work days of the month: the hours typed, Friday hours with them, land in P_Action (work is the month's hours less the absence).
     <Fact>
     Public Sub WorkSheetSavesTheMonthsHours()
