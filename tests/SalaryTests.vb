@@ -116,4 +116,29 @@ Public Class SalaryTests
         Assert.Equal({"11401 9901 10000000 0", "31101  0 10000000"},
                      Lines("Select AstAccCode, DetailAccCode, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By idRow"))
     End Sub
+
+    ' The salary voucher of the month's payroll run, refused once the employer's insurance (BossIns) is left without a debit account on 014's
+    ' list, opens the problem list (frmDocProblem): its rows name the person, the field and the cost group (P_Doc_Check's Pcode, Problem, Code).
+    <Fact>
+    Public Sub ProblemListNamesTheStaffFieldAndGroupLackingAnAccount()
+        SalaryJobsTests.TwoEmployees()
+        SalaryJobsTests.Worked("9951 0", "9952 0")
+        Assert.Contains("محاسبات با موفقيت انجام شد ", SalaryJobsTests.OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) SalaryJobsTests.Click(F, "m_save")))
+        SalaryJobsTests.OnScreen("پيكربندي", "حساب هاي بدهكار سند حقوق", Sub(F)
+                                                                          Dim G = CType(SalaryJobsTests.Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                          SalaryJobsTests.TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 5) = "BossIns"), 2, "")
+                                                                          SalaryJobsTests.Click(F, "cmdOk")
+                                                                      End Sub)
+        Assert.StartsWith("اقلام سند ناقص است", Issue("سند حقوق", 1).First)
+        Dim Shown As New List(Of String)
+        Ui.Run(Sub()
+                   Dim P = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmDocProblem")
+                   Dim G = CType(SalaryJobsTests.Box(P, "fgShow"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                   For R = 0 To G.Rows - 1
+                       Shown.Add(String.Join(" ", Enumerable.Range(1, G.Cols - 1).Select(Function(C) G.get_TextMatrix(R, C))))
+                   Next
+                   P.Close()
+               End Sub)
+        Assert.Equal({"كد پرسنلي شرح كد", "9951 BossIns 1", "9952 BossIns 1"}, Shown.ToArray)
+    End Sub
 End Class
