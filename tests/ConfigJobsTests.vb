@@ -161,6 +161,23 @@ Public Class ConfigJobsTests
         Assert.Equal("31101", BuyConfigJobsTests.Rows("Select Distinct Ast From p_DSalaryAcc2"))
     End Sub
 
+    ' On the salary voucher's debit accounts the field name and its key FName (which the save reads back) are cancelled in StartEdit: a key typed
+    ' on them opens no editor, and the list is saved under its own field.
+    <Fact>
+    Public Sub SalaryDebitFieldNameIsNotTyped()
+        AssetJobsTests.Screen("پيكربندي", "حساب هاي بدهكار سند حقوق", Sub(F)
+            Dim G = Grid(F, "fgList")
+            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 5) = "OverPay")
+            For Each C In {1, 5}
+                G.Select(R, C)
+                Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("x"c))
+                Assert.Null(G.Editor)
+            Next
+            Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
+        End Sub)
+        Assert.Equal("اضافه كار", BuyConfigJobsTests.Rows("Select FNamef From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
+    End Sub
+
     ' Two cost groups added below the list (the Down key on its last row) and the first one renamed are saved; one deleted (the Delete key) is gone.
     <Fact>
     Public Sub CostGroupsAreAddedRenamedAndDeleted()

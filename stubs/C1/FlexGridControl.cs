@@ -733,6 +733,7 @@ namespace C1.Win.C1FlexGrid
             if (!CanEdit(r, c)) return false;
             if (r != row || c != col) Select(r, c);
             var be = new RowColEventArgs(r, c); BeforeEdit?.Invoke(this, be); if (be.Cancel) return false;
+            var se = new RowColEventArgs(r, c); StartEdit?.Invoke(this, se); if (se.Cancel) return false;
             var list = ComboListOf(r, c);
             Control ed = GetCellStyle(r, c)?.Editor ?? cols[c].Editor; ownEditor = ed == null;
             if (ed == null && !string.IsNullOrEmpty(list) && list != "...")
@@ -756,7 +757,6 @@ namespace C1.Win.C1FlexGrid
             var rc = GetCellRect(r, c); ed.Bounds = new Rectangle(rc.X + 1, rc.Y + 2, rc.Width - 2, rc.Height - 3);
             ed.KeyDown += Editor_KeyDown; ed.KeyPress += Editor_KeyPress; ed.KeyUp += Editor_KeyUp; ed.TextChanged += Editor_TextChanged; ed.Leave += Editor_Leave;
             if (ed.Parent != this) Controls.Add(ed); ed.Visible = true; ed.BringToFront();
-            StartEdit?.Invoke(this, new RowColEventArgs(r, c));
             SetupEditor?.Invoke(this, new RowColEventArgs(r, c));
             if (editor == null) return false;
             ed.Focus(); if (ed is TextBox t2) t2.SelectAll();
