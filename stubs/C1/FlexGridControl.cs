@@ -707,12 +707,13 @@ namespace C1.Win.C1FlexGrid
         }
 
         // ---- editing
-        internal bool CanEdit(int r, int c) => AllowEditing && r >= rows.Fixed && c >= cols.Fixed && r < rows.Count && c < cols.Count && cols[c].AllowEditing && rows[r].AllowEditing && !rows[r].isNode;
+        // A node row's cells stay shut, but its check boxes take the user's click or Space (C1's AllowNodeCellCheck).
+        internal bool CanEdit(int r, int c, bool check = false) => AllowEditing && r >= rows.Fixed && c >= cols.Fixed && r < rows.Count && c < cols.Count && cols[c].AllowEditing && rows[r].AllowEditing && (check || !rows[r].isNode);
         internal string cellComboList;
         string ComboListOf(int r, int c) => GetCellStyle(r, c)?.ComboList ?? (string.IsNullOrEmpty(cellComboList) ? cols[c].ComboList : cellComboList);
         void ToggleCheck(int r, int c)
         {
-            if (!CanEdit(r, c)) return;
+            if (!CanEdit(r, c, true)) return;
             var be = new RowColEventArgs(r, c); BeforeEdit?.Invoke(this, be); if (be.Cancel) return;
             var now = GetCellCheck(r, c) == CheckEnum.Checked ? CheckEnum.Unchecked : CheckEnum.Checked;
             var ve = new ValidateEditEventArgs(r, c) { Checkbox = now }; ValidateEdit?.Invoke(this, ve); if (ve.Cancel) return;
