@@ -67,6 +67,40 @@ Public Class InvSaleJobs2Tests
                                  Assert.Equal(0L, CLng(R("TakhirDays")))
                              End Sub)
     End Sub
+    ' Automatic invoices (frmFactAuto) for two orders of customer 9403 (ZenriRiaJobs5Tests.Entered) saved and approved on 011's sales manager: in the
+    ' search (بازيابي) each request's row is ticked with Space on its tick cell, and each request gets its sale invoice.
+    <Fact>
+    Public Sub AutomaticInvoicesAreIssuedForRequestsTickedWithSpace()
+        ZenriRiaJobs5Tests.Entered()
+        ZenriRiaJobsTests.Screen(Of ZenriRia.FrmSalesManager)("مديريت فروش", Sub(M)
+            Dim G = CType(Members.Field(M, "gridBasket"), Janus.Windows.GridEX.GridEX)
+            For Each Q In {"1", "2"}
+                ZenriRiaJobs5Tests.NewOrder(M, "9403", Sub(E)
+                                                           ZenriRiaJobs5Tests.Ordered(E, "Z9401", Q) : ZenriRiaJobs5Tests.Ordered(E, "Z9402", "1")
+                                                           Dialogs.Answering(Sub() ZenriRiaJobsTests.Click(E, "btnOk"))
+                                                       End Sub)
+                Dialogs.Answering(Sub() ZenriRiaJobsTests.Click(M, "radMenuItem1"))
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode1").Value) = "9403")
+                Dialogs.Answering(Sub() ZenriRiaJobsTests.Click(M, "radMenuItem7"))
+            Next
+        End Sub)
+        Dim Listed As String() = Nothing
+        MainTests.FromRibbon("فروش", "صدور فاکتور", Sub(F)
+            Dim A = CType(F, Sale.frmFactAuto)
+            Dialogs.Answering(Of Sale.frmCustomBaseSearchNested)(Sub() A.cmdLoadData.PerformClick(), Sub(S)
+                S.CmdFilter.PerformClick()
+                For Each I In Enumerable.Range(1, S.fgList.Rows - 1).Where(Function(R) S.fgList.get_IsSubtotal(R))
+                    S.fgList.Select(I, 1)
+                    Members.Invoke(S.fgList, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                Next
+                S.cmdOk.PerformClick()
+            End Sub)
+            Listed = Enumerable.Range(1, A.flxGRDB.Rows - 1).Select(Function(I) A.flxGRDB.get_TextMatrix(I, 4)).ToArray
+            Assert.Equal({"صدور فاکتور انجام شد"}, Dialogs.Answering(Sub() A.cmdCalculate.PerformClick()).Select(Function(T) T.Trim))
+        End Sub)
+        Assert.Equal({"مشتري دوم", "مشتري دوم"}, Listed)
+        Assert.Equal({"3000", "4000"}, ZenriRiaJobsTests.Rows("Select FactPrice From Fact Where TypeNo = 12 And DetailCode1 = 9403 Order By FactPrice"))
+    End Sub
     ' Batches (frmBatch): a good's batch is refused without its number, saved once confirmed with its description, code and
     ' Jalali expiry date, found again by its number, and Ctrl+D shows its dates in the Gregorian calendar.
     <Fact>

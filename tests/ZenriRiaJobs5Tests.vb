@@ -154,7 +154,7 @@ Public Class ZenriRiaJobs5Tests
     End Sub
 
     ' A new order in مديريت فروش with centre 1, visitor 9402 and customer Customer picked with their buttons, handed to Act.
-    Private Shared Sub NewOrder(ByVal M As FrmSalesManager, ByVal Customer As String, ByVal Act As Action(Of FrmOrderEntry))
+    Friend Shared Sub NewOrder(ByVal M As FrmSalesManager, ByVal Customer As String, ByVal Act As Action(Of FrmOrderEntry))
         Dialogs.Answering(Of FrmOrderEntry)(Sub() J.Click(M, "radMenuItem2"),
             Sub(E)
                 For Each U In {({"ucDS", "1"}), ({"ucCustomer", Customer}), ({"ucVisitor", "9402"})}
@@ -166,7 +166,7 @@ Public Class ZenriRiaJobs5Tests
     End Sub
 
     ' Good Code double-clicked in the order's goods list and Qty typed into the quantity dialog; the messages the dialog gave.
-    Private Shared Function Ordered(ByVal E As FrmOrderEntry, ByVal Code As String, ByVal Qty As String) As List(Of String)
+    Friend Shared Function Ordered(ByVal E As FrmOrderEntry, ByVal Code As String, ByVal Qty As String) As List(Of String)
         Dim P = CType(Members.Field(E, "gridProd"), Janus.Windows.GridEX.GridEX), Said As List(Of String) = Nothing
         P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) CStr(P.GetRow(I).Cells("GoodCode").Value) = Code)
         Dialogs.Answering(Of FrmOrderProdEntry)(Sub() Members.Invoke(P, "OnDoubleClick", EventArgs.Empty),
