@@ -139,6 +139,37 @@ Public Class MaliJobsTests
             End Try
         End Sub)
     End Sub
+    ' A wrong date (1405/13/40) is refused on leaving the box and again on "ثبت", which puts the focus back in the box; the main window, activated again
+    ' as the message box closes (the window manager's WM_ACTIVATE, which Xvfb without one does not send), shows it no more; corrected, the voucher is saved.
+    <Fact>
+    Public Sub WrongVoucherDateRefusedOnceThenCorrectedAndSaved()
+        FromRibbon("صدور سند", Sub(F)
+            Dim D = CType(F, Mali.frmAccDocuments)
+            Dim No As Integer = 0
+            Try
+                Dim Bad = {"تاريخ نامعتبر است"}
+                D.TempDocNo.Text = "جديد"
+                Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
+                D.SemiDocDate.Text = "1405/13/40"
+                Assert.Equal(Bad, Dialogs.Answering(Sub() Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)))
+                Assert.Equal(Bad, Dialogs.Answering(Sub() D.cmdSave.PerformClick()))
+                Assert.Same(D.SemiDocDate, D.ActiveControl)
+                Dim Again = Dialogs.Answering(Sub() Members.Invoke(F.MdiParent, "WndProc", System.Windows.Forms.Message.Create(F.MdiParent.Handle, &H6, New IntPtr(1), IntPtr.Zero)))
+                D.SemiDocDate.Text = "1405/11/25"
+                Assert.Empty(Again)
+                Assert.Empty(Dialogs.Answering(Sub()
+                                                   Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
+                                                   Typed(D.fgList, 1, 2, "11101") : Typed(D.fgList, 1, 1, "1001") : Typed(D.fgList, 1, 3, "تاريخ اصلاح شده") : Typed(D.fgList, 1, 4, "5000000")
+                                                   Typed(D.fgList, 2, 2, "61101") : Typed(D.fgList, 2, 1, "1001") : Typed(D.fgList, 2, 5, "5000000")
+                                               End Sub))
+                Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+                No = CInt(D.TempDocNo.Text)
+                Assert.Equal({"11101 1001 تاريخ اصلاح شده 5000000 0", "61101 1001 تاريخ اصلاح شده 0 5000000"}, Lines(No))
+            Finally
+                If No > 0 Then SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No)
+            End Try
+        End Sub)
+    End Sub
     ' The fiscal year 1406: an empty year is refused, an existing one (1405) shows its dates and can't be saved again, 1406 gets its dates and is saved;
     ' the closing screen then opens on 1405 and 1406 without saying 1406 is missing.
     <Fact>

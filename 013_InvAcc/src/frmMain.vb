@@ -447,6 +447,17 @@ Public Class frmMain
         Return T
     End Function
 
+    ' Mono, as this window is activated again (a message box over a screen closed), makes the screen its active control anew and raises Leave on the
+    ' screen's focused box, as Windows does not: a box whose Leave shows a message (a wrong date on "صدور سند") showed it again at each close.
+    ' The screen's active control is set aside while Mono does so, then given back with the focus.
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        Dim Child As Form = If(m.Msg = &H6 AndAlso m.WParam <> IntPtr.Zero, ActiveMdiChild, Nothing), Box As Control = Child?.ActiveControl
+        Dim Active As FieldInfo = If(Box Is Nothing, Nothing, GetType(ContainerControl).GetField("active_control", BindingFlags.NonPublic Or BindingFlags.Instance))
+        If Active IsNot Nothing Then Active.SetValue(Child, Nothing)
+        MyBase.WndProc(m)
+        If Active IsNot Nothing Then Active.SetValue(Child, Box) : Box.Focus()
+    End Sub
+
     ' Status-bar message of the screens (F2 hints and the like).
     Public Shared Sub SetsbMain(ByVal StrMsg As String)
         DevTools.stbMsg(StrMsg)
