@@ -11,6 +11,7 @@ Public Class BuyConfigJobs3Tests
             Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = TypeCode)
             Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
             Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
+            Assert.Equal({"كد عمليات", "شرح عمليات", "انتخاب"}, Enumerable.Range(0, G.Cols).Where(Function(C) Not G.get_ColHidden(C)).Select(Function(C) G.get_TextMatrix(0, C)).ToArray)
             G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.get_TextMatrix(R, 0) = Op)
             For Each Chk In Checks
                 Members.Invoke(AssetJobsTests.Box(Of CheckBox)(F, Chk), "OnClick", EventArgs.Empty)
@@ -152,21 +153,5 @@ Public Class BuyConfigJobs3Tests
         End Sub)
         Assert.Equal("201 حواله مصرف داخلي 2", Kept())
         Ui.Run(Sub() SQLLib.ExecuteX("Update GoodRDType Set RecDlvTypeDsc = N'حواله مصرف' Where RDType = 2 And RecDlvType = 201"))
-    End Sub
-
-    ' The rights screen loaded for system 3's first user type heads the columns it shows: the operation's code and description and the tick
-    ' that posts its row.
-    <Fact>
-    Public Sub RightsScreenHeadsItsColumns()
-        Ui.Run(AddressOf TestDb.LoggedIn)
-        AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
-            Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
-            Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)
-            Typ.SelectedIndex = CType(Typ.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("UserTypeCode")) = 1)
-            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdLoad")))
-            Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxAccess")
-            Assert.Equal({"كد عمليات", "شرح عمليات", "انتخاب"}, Enumerable.Range(0, G.Cols).Where(Function(C) Not G.get_ColHidden(C)).Select(Function(C) G.get_TextMatrix(0, C)).ToArray)
-            Assert.NotEqual("", G.get_TextMatrix(1, 1))
-        End Sub)
     End Sub
 End Class

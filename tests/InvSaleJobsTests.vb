@@ -304,7 +304,7 @@ Public Class InvSaleJobsTests
     End Sub
 
     ' Persons ("code name position [date]") of customer Company typed into the blank row of the persons' window (the persons button of
-    ' 012's "سهامداران"; 006's customer screen hides its own): the code inserts the person, the rest is kept as the user moves on to the new blank row.
+    ' 012's "سهامداران"; 006's customer screen hides its own), under its columns' captions: the code inserts the person, the rest is kept as the user moves on to the new blank row.
     Friend Shared Sub CompanyPersons(ByVal Company As String, ByVal ParamArray Persons As String())
         MaliJobsTests.FromRibbon("سهامداران",
                              Sub(F As Object)
@@ -313,6 +313,7 @@ Public Class InvSaleJobsTests
                                  Try
                                      P.txtCompanyCode.Text = Company
                                      Dim G As Object = Members.Field(P, "_vsfCompanyPersonels")
+                                     Assert.Equal({"كد", "نام", "سمت", "تاريخ", "اعتبار"}, Enumerable.Range(1, 5).Select(Function(C) CStr(G.get_TextMatrix(0, C))).ToArray)
                                      For Each S In Persons
                                          Dim V = S.Split(" "c), R As Integer = G.Rows - 1
                                          Assert.Empty(Dialogs.Answering(Sub()

@@ -47,21 +47,6 @@ Public Class MaliJobs2Tests
         End Try
     End Sub
 
-    ' The persons' window (the persons button of "سهامداران") names its columns over the blank row where a person is typed: code, name, position, date, credit.
-    <Fact>
-    Public Sub PersonsWindowNamesItsColumns()
-        MaliJobsTests.FromRibbon("سهامداران", Sub(F As Object)
-            F.cmdPersonel.PerformClick()
-            Dim P = Application.OpenForms.Cast(Of Form).Single(Function(X) X.GetType.Name = "frmCompanyPersonels")
-            Try
-                Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(P, "vsfCompanyPersonels")
-                Assert.Equal({"كد", "نام", "سمت", "تاريخ", "اعتبار"}, Enumerable.Range(1, 5).Select(Function(C) G.get_TextMatrix(0, C)).ToArray)
-            Finally
-                P.Close()
-            End Try
-        End Sub)
-    End Sub
-
     ' Two balanced vouchers of 1405/03/10-11 of our own numbers: sales on credit to detail 1001, then cash received.
     ' SQL: the transfer needs numbers apart from the destination's (1, 2); 012's voucher screen turns a typed number above the year's next into the next.
     Private Shared Sub Vouchers(ByVal Keep As Boolean)

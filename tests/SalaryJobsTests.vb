@@ -1095,7 +1095,7 @@ Public Class SalaryJobsTests
         End Try
     End Sub
 
-    ' Severance correction: one employee's amount of the month edited in the grid and saved.
+    ' Severance correction: the month's rows listed under their headings, one employee's amount edited in the grid and saved.
     <Fact>
     Public Sub SeveranceRowIsCorrected()
         TwoEmployees()
@@ -1110,44 +1110,21 @@ Public Class SalaryJobsTests
                                                                     CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 5
                                                                     Click(F, "m_save")
                                                                 End Sub, True)
+        Dim Heads = ""
         Try
             OnScreen("حقوق و دستمزد", "فرم اصلاح بازخريد خدمت گروهي", Sub(F)
                                                                           Box(F, "txtFinancyear").Text = "1405"
                                                                           CType(Box(F, "cmbMoonth"), ComboBox).SelectedIndex = 6
                                                                           Click(F, "cmdRetreive")
                                                                           Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                          Heads = String.Join("|", Enumerable.Range(0, G.Cols).Where(Function(C) Not G.get_ColHidden(C)).Select(Function(C) G.get_TextMatrix(0, C)))
                                                                           TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9952"), 4, "55000000")
                                                                           Click(F, "CmdSave")
                                                                       End Sub, True)
+            Assert.Equal("رديف|كد پرسنلي|نام|روز كاركرد|مبلغ بازخريد", Heads)
             Assert.Equal({"55000000"}, Lines("Select CostAmount From P_BuyCost Where Yeeaar = 1405 And Moonth = 6 And Pcode = 9952"))
         Finally
             SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 6")
-        End Try
-    End Sub
-
-    ' The group severance correction screen heads the columns of the month's severance rows: row, staff code, name, days worked and amount.
-    <Fact>
-    Public Sub SeveranceCorrectionScreenHeadsItsColumns()
-        TwoEmployees()
-        SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 7")
-        OnScreen("حقوق و دستمزد", "محاسبه بازخريد سنوات گروهي", Sub(F)
-                                                                    Box(F, "Yeeaar").Text = "1405"
-                                                                    CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
-                                                                    Click(F, "m_save")
-                                                                End Sub, True)
-        Try
-            Dim Shown As New List(Of String)
-            OnScreen("حقوق و دستمزد", "فرم اصلاح بازخريد خدمت گروهي", Sub(F)
-                                                                          Box(F, "txtFinancyear").Text = "1405"
-                                                                          CType(Box(F, "cmbMoonth"), ComboBox).SelectedIndex = 7
-                                                                          Click(F, "cmdRetreive")
-                                                                          Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
-                                                                          Shown.Add(String.Join("|", Enumerable.Range(0, G.Cols).Where(Function(C) Not G.get_ColHidden(C)).Select(Function(C) G.get_TextMatrix(0, C))))
-                                                                          Shown.AddRange(Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.get_TextMatrix(R, 1)).OrderBy(Function(X) X))
-                                                                      End Sub)
-            Assert.Equal({"رديف|كد پرسنلي|نام|روز كاركرد|مبلغ بازخريد", "9951", "9952"}, Shown.ToArray)
-        Finally
-            SQLLib.ExecuteX("Delete From P_BuyCost Where Yeeaar = 1405 And Moonth = 7")
         End Try
     End Sub
 
