@@ -209,6 +209,23 @@ Public Class MaliJobsTests
         End Try
     End Sub
 
+    ' A confirmed voucher loaded on "ثبت در دفاتر قانوني" is listed under the columns' captions.
+    <Fact>
+    Public Sub LegalBooksListTheVoucherUnderTheColumnsCaptions()
+        Dim No = Voucher("1405/01/03", "سند نقد", {"11101", "1001", "نقد", "1000", "", "61101", "1001", "نقد", "", "1000"}, 2)
+        Try
+            FromRibbon("ثبت در دفاتر قانوني", Sub(F)
+                Dim T = CType(F, Mali.frmTotalDoc)
+                T.End_Date.Text = "1405/01/03"
+                Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
+                Assert.Equal({"شماره موقت " & No, "تاريخ 1405/01/03", "شرح سند سند نقد"}, Enumerable.Range(2, 3).Select(Function(C) T.fgList.TextMatrix(0, C) & " " & T.fgList.TextMatrix(1, C)).ToArray())
+                Assert.Equal("شماره دائم", T.fgList.TextMatrix(0, 1))
+            End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No))
+        End Try
+    End Sub
+
     Private Shared Function Numbers(ByVal L As Integer()) As String()
         Dim N As String() = Nothing
         Ui.Run(Sub() N = SQLLib.SelectX("Select TempDocNo, AlDocNo, TotalDocNo From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (" & String.Join(", ", L) & ") Order By TempDocNo").Rows.Cast(Of DataRow).
