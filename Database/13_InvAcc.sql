@@ -890,7 +890,7 @@ GO
 IF NOT EXISTS (SELECT 1 FROM GoodGroup WHERE GID = 416)
 BEGIN
     SET IDENTITY_INSERT GoodGroup ON
-    INSERT INTO GoodGroup (GID, GName, PGId) VALUES (416, N'تامين كنندگان امانی', 0)
+    INSERT INTO GoodGroup (GID, GName, PGId, GCode) VALUES (416, N'تامين كنندگان امانی', 0, N'416')
     SET IDENTITY_INSERT GoodGroup OFF
 END
 GO

@@ -306,6 +306,22 @@ Public Class AssetJobsTests
         End Sub)
     End Sub
 
+    ' A customer of a detail class and a good, entered on their screens, are listed for their credit days under the columns' captions.
+    <Fact>
+    Public Sub InvoiceCreditDaysAreListedUnderTheirColumnsCaptions()
+        FreshDbJobsTests.Classed(95, "مشتريان آزمون", 2)
+        FreshDbJobsTests.NewCustomer(9503, "مشتري ج", 95)
+        InvAccJobsTests.GoodEntered("95003", "كالاي ج", 1)
+        Screen("اموال", "تعيين مدت اعتبار فاکتور ...", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxCredit")
+            For Each B In {"txtDetailClass 95", "txtDetailAccCode 9503", "txtGoodGroup ", "txtGoodCode 95003"}
+                Box(Of Control)(F, B.Split(" "c)(0)).Text = B.Split(" "c)(1)
+            Next
+            Assert.Empty(Shown(Sub() Click(F, "CmdRet")))
+            Assert.Equal({"كد تفصيل 9503", "شرح تفصيل مشتري ج", "كد كالا 95003", "نام كالا كالاي ج", "مدت اعتبار 0"}, Enumerable.Range(1, 5).Select(Function(C) G.get_TextMatrix(0, C) & " " & G.get_TextMatrix(1, C)).ToArray)
+        End Sub)
+    End Sub
+
     ' A message of the chosen kind is kept under the sender's code.
     <Fact>
     Public Sub MessageIsSentWithItsKind()
