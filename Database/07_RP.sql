@@ -363,6 +363,12 @@ AS
 SELECT S.DevID, S.StatusCode, S.StatusName FROM R_StatusType S
 WHERE EXISTS (SELECT 1 FROM R_StatusChange C WHERE C.DevID = S.DevID AND C.FStatus = S.StatusCode)
 GO
+-- A receipt's or payment's statuses in order, as the status list (frmRecPayDel) shows them and deletes the last one (its voucher by DocYear/TempDocNo/idAutoDoc).
+CREATE VIEW R_vwRPStatus
+AS
+SELECT S.idStatus, S.idRP, T.StatusName, S.StrStatusDate, D.DetailAccDesc, S.SerialNo, S.Description, S.TempDocNo AS DocNo, S.DocYear, S.TempDocNo, S.idAutoDoc, S.StatusCode, S.DetailCode
+FROM R_RPStatus S LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = S.DetailCode
+GO
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (2, 1, 3, N'مشتري')
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (1, 1, 2)

@@ -196,6 +196,26 @@ Public Class RPJobsTests
         Assert.True(G.FinishEditing())
     End Sub
 
+    ' A received cheque moved to the status change's list: its view lists its status with its name and date under the columns' captions.
+    <Fact>
+    Public Sub ReceivedChequesStatusIsListedFromTheStatusChange()
+        Seeded()
+        Dim No = ChequeReceived("940901", 700000)
+        FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
+            Dim F = CType(G, RP.frmStatusChange)
+            F.txtCheqNo.Text = "940901"
+            Assert.Empty(Shown(Sub() F.cmdLoad.PerformClick()))
+            Assert.Empty(Shown(Sub() F.cnb1.PerformClick()))
+            Dim Listed As New List(Of String)
+            Assert.Empty(AssetJobsTests.Shown(Sub() F.cmdView2.PerformClick(), Sub(D)
+                                                                                  Dim L = CType(D, RP.frmRecPayDel).fgList
+                                                                                  Listed.AddRange(Enumerable.Range(0, L.Rows).Select(Function(R) L.get_TextMatrix(R, 1) & " " & L.get_TextMatrix(R, 2)))
+                                                                                  D.Close()
+                                                                              End Sub))
+            Assert.Equal({"وضعيت تاريخ", "در جريان وصول " & CStr(TestDb.Scalar("Select StrReceiveDate From RecPay Where DevID = 2 And ReceiveNo = " & No))}, Listed)
+        End Sub)
+    End Sub
+
     <Fact>
     Public Sub ChequeBookOfABankIsSavedFromItsListAndACountOfZeroIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
