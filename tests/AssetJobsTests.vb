@@ -309,16 +309,16 @@ Public Class AssetJobsTests
     ' A customer of a detail class and a good, entered on their screens, are listed for their credit days under the columns' captions.
     <Fact>
     Public Sub InvoiceCreditDaysAreListedUnderTheirColumnsCaptions()
-        FreshDbJobsTests.Classed(95, "مشتريان آزمون", 2)
-        FreshDbJobsTests.NewCustomer(9503, "مشتري ج", 95)
-        InvAccJobsTests.GoodEntered("95003", "كالاي ج", 1)
+        FreshDbJobsTests.Classed(97, "مشتريان اعتبار", 2)
+        FreshDbJobsTests.NewCustomer(9703, "مشتري ج", 97)
+        InvAccJobsTests.GoodEntered("97003", "كالاي ج", 1)
         Screen("اموال", "تعيين مدت اعتبار فاکتور ...", Sub(F)
             Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "flxCredit")
-            For Each B In {"txtDetailClass 95", "txtDetailAccCode 9503", "txtGoodGroup ", "txtGoodCode 95003"}
+            For Each B In {"txtDetailClass 97", "txtDetailAccCode 9703", "txtGoodGroup ", "txtGoodCode 97003"}
                 Box(Of Control)(F, B.Split(" "c)(0)).Text = B.Split(" "c)(1)
             Next
             Assert.Empty(Shown(Sub() Click(F, "CmdRet")))
-            Assert.Equal({"كد تفصيل 9503", "شرح تفصيل مشتري ج", "كد كالا 95003", "نام كالا كالاي ج", "مدت اعتبار 0"}, Enumerable.Range(1, 5).Select(Function(C) G.get_TextMatrix(0, C) & " " & G.get_TextMatrix(1, C)).ToArray)
+            Assert.Equal({"كد تفصيل 9703", "شرح تفصيل مشتري ج", "كد كالا 97003", "نام كالا كالاي ج", "مدت اعتبار 0"}, Enumerable.Range(1, 5).Select(Function(C) G.get_TextMatrix(0, C) & " " & G.get_TextMatrix(1, C)).ToArray)
         End Sub)
     End Sub
 
