@@ -312,7 +312,7 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @NewAst
 INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
 SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail, 0), NULLIF(@Branch, 0), @Desc, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
-UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
+UPDATE R_RPStatus SET DocYear = @FinancYear, TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque. The received cheque is device 2
 -- (the references, frmDevRef, list device 2; the invoices' credit days, frmFactCreditDays, take device 2 in status 3 as bounced).

@@ -196,9 +196,10 @@ Public Class RPJobsTests
         Assert.True(G.FinishEditing())
     End Sub
 
-    ' A received cheque moved to the status change's list: its view lists its status with its name and date under the columns' captions.
+    ' A received cheque collected on the status change, then its last status deleted from the receipt's status list ("حذف" on "دريافت"): the list shows
+    ' both statuses under the columns' captions, and the deletion takes the collection's voucher with it and puts the cheque back in its first status.
     <Fact>
-    Public Sub ReceivedChequesStatusIsListedFromTheStatusChange()
+    Public Sub ReceivedChequesLastStatusIsDeletedWithItsVoucherFromTheStatusList()
         Seeded()
         Dim No = ChequeReceived("940901", 700000)
         FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
@@ -206,14 +207,25 @@ Public Class RPJobsTests
             F.txtCheqNo.Text = "940901"
             Assert.Empty(Shown(Sub() F.cmdLoad.PerformClick()))
             Assert.Empty(Shown(Sub() F.cnb1.PerformClick()))
-            Dim Listed As New List(Of String)
-            Assert.Empty(AssetJobsTests.Shown(Sub() F.cmdView2.PerformClick(), Sub(D)
-                                                                                  Dim L = CType(D, RP.frmRecPayDel).fgList
-                                                                                  Listed.AddRange(Enumerable.Range(0, L.Rows).Select(Function(R) L.get_TextMatrix(R, 1) & " " & L.get_TextMatrix(R, 2)))
-                                                                                  D.Close()
-                                                                              End Sub))
-            Assert.Equal({"وضعيت تاريخ", "در جريان وصول " & CStr(TestDb.Scalar("Select StrReceiveDate From RecPay Where DevID = 2 And ReceiveNo = " & No))}, Listed)
+            Assert.Equal({"اتمام عملیات"}, Shown(Sub() F.cmdOk.PerformClick()))
         End Sub)
+        Dim Auto = TestDb.Scalar("Select S.idAutoDoc From R_RPStatus S Inner Join RecPay R On R.idRP = S.idRP Where R.DevID = 2 And R.ReceiveNo = " & No & " And S.StatusCode = 2")
+        Dim Day = CStr(TestDb.Scalar("Select StrReceiveDate From RecPay Where DevID = 2 And ReceiveNo = " & No))
+        FromRibbon("دريافت", 0, Sub(G)
+            Dim F = CType(G, RP.frmRecPay_new)
+            F.ReceiveNo.Text = CStr(No)
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(F, "ReceiveNo_KeyDown", F.ReceiveNo, New KeyEventArgs(Keys.Enter))))
+            Dim Listed As New List(Of String), Said As New List(Of String)
+            Said.AddRange(AssetJobsTests.Shown(Sub() F.TlbDel.PerformClick(), Sub(D)
+                                                                                 Dim L = CType(D, RP.frmRecPayDel).fgList
+                                                                                 Listed.AddRange(Enumerable.Range(0, L.Rows).Select(Function(R) L.get_TextMatrix(R, 1) & " " & L.get_TextMatrix(R, 2)))
+                                                                                 Said.AddRange(AssetJobsTests.Shown(Sub() CType(D, RP.frmRecPayDel).Command1.PerformClick()))
+                                                                                 If Not D.IsDisposed AndAlso D.Visible Then D.Close()
+                                                                             End Sub))
+            Assert.Equal({"وضعيت تاريخ", "در جريان وصول " & Day, "وصول شده " & Day}, Listed)
+            Assert.Equal({"آيا مطمئن هستيد؟"}, Said)
+        End Sub)
+        Assert.Equal("1 0", BuyConfigJobsTests.Rows("Select lastStatus, (Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto & ") From RecPay Where DevID = 2 And ReceiveNo = " & No))
     End Sub
 
     <Fact>
