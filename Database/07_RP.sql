@@ -312,7 +312,7 @@ FROM A_AstAccIdent A WHERE A.AstAccCode = @NewAst
 INSERT INTO A_AccDocItems (FinancYear, TempDocNo, idAutoDoc, TotalAccCode, AstAccCode, DetailAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice)
 SELECT @FinancYear, @No, @idAutoDoc, A.TotalAccCode, @OldAst, NULLIF(@OldDetail, 0), NULLIF(@Branch, 0), @Desc, CASE WHEN @RPCode = 1 THEN 0 ELSE @Price END, CASE WHEN @RPCode = 1 THEN @Price ELSE 0 END
 FROM A_AstAccIdent A WHERE A.AstAccCode = @OldAst
-UPDATE R_RPStatus SET TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
+UPDATE R_RPStatus SET DocYear = @FinancYear, TempDocNo = @No, idAutoDoc = @idAutoDoc WHERE idStatus = @idStatus
 GO
 -- The instruments the menu opens (receipt and payment cheques, and cash) and the first status of a cheque. The received cheque is device 2
 -- (the references, frmDevRef, list device 2; the invoices' credit days, frmFactCreditDays, take device 2 in status 3 as bounced).
@@ -362,6 +362,12 @@ CREATE VIEW R_vwFStatus
 AS
 SELECT S.DevID, S.StatusCode, S.StatusName FROM R_StatusType S
 WHERE EXISTS (SELECT 1 FROM R_StatusChange C WHERE C.DevID = S.DevID AND C.FStatus = S.StatusCode)
+GO
+-- A receipt's or payment's statuses in order, as the status list (frmRecPayDel) shows them and deletes the last one (its voucher by DocYear/TempDocNo/idAutoDoc).
+CREATE VIEW R_vwRPStatus
+AS
+SELECT S.idStatus, S.idRP, T.StatusName, S.StrStatusDate, D.DetailAccDesc, S.SerialNo, S.Description, S.TempDocNo AS DocNo, S.DocYear, S.TempDocNo, S.idAutoDoc, S.StatusCode, S.DetailCode
+FROM R_RPStatus S LEFT JOIN R_StatusType T ON T.DevID = S.DevID AND T.StatusCode = S.StatusCode LEFT JOIN A_DetailAccIdent D ON D.DetailAccCode = S.DetailCode
 GO
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus) VALUES (2, 1, 2)
 INSERT INTO R_StatusChange (DevID, FStatus, TStatus, DetailName) VALUES (2, 1, 3, N'مشتري')
