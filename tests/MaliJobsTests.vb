@@ -195,7 +195,7 @@ Public Class MaliJobsTests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_FinancYearInf Where FinancYear = N'1406'"))
         End Try
     End Sub
-    ' Posting to the legal books: a range holding an unconfirmed voucher is refused; the two confirmed vouchers get the next permanent numbers
+    ' Posting to the legal books: a range holding an unconfirmed voucher is refused; the two confirmed vouchers, listed under the columns' captions, get the next permanent numbers
     ' and the next total number; taking the books back sets both to 0 again (an empty number is refused first).
     <Fact>
     Public Sub LegalBooksPostedAndTakenBack()
@@ -212,6 +212,7 @@ Public Class MaliJobsTests
                 Assert.Equal({".برخي اسناد در اين محدوده تاييد نشده‌اند"}, Yes(Sub() T.cmdLoad.PerformClick()))
                 T.End_Date.Text = "1405/01/06"
                 Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
+                Assert.Equal({"شماره دائم", "شماره موقت", "تاريخ", "شرح سند"}, Enumerable.Range(1, 4).Select(Function(C) T.fgList.TextMatrix(0, C)).ToArray())
                 Assert.Equal({(Al + 1) & " " & L(0) & " 1405/01/05", (Al + 2) & " " & L(1) & " 1405/01/06"}, Enumerable.Range(1, T.fgList.Rows - 1).Select(Function(R) T.fgList.TextMatrix(R, 1) & " " & T.fgList.TextMatrix(R, 2) & " " & T.fgList.TextMatrix(R, 3)).ToArray())
                 Assert.Empty(Yes(Sub() T.cmdsave.PerformClick()))
                 ' The total voucher's items: each general account's debit and credit (lines typed by hand carry only their subsidiary account).
@@ -237,23 +238,6 @@ Public Class MaliJobsTests
             Assert.Equal({L(0) & " 0 0", L(1) & " 0 0", L(2) & " 0 0"}, Numbers(L))
         Finally
             Ui.Run(Sub() SQLLib.ExecuteX(String.Concat(L.Select(Function(N) "Exec A_spDeleteDoc N'1405', " & N & " "))))
-        End Try
-    End Sub
-
-    ' A confirmed voucher loaded on "ثبت در دفاتر قانوني" is listed under the columns' captions.
-    <Fact>
-    Public Sub LegalBooksListTheVoucherUnderTheColumnsCaptions()
-        Dim No = Voucher("1405/01/03", "سند نقد", {"11101", "1001", "نقد", "1000", "", "61101", "1001", "نقد", "", "1000"}, 2)
-        Try
-            FromRibbon("ثبت در دفاتر قانوني", Sub(F)
-                Dim T = CType(F, Mali.frmTotalDoc)
-                T.End_Date.Text = "1405/01/03"
-                Assert.Empty(Yes(Sub() T.cmdLoad.PerformClick()))
-                Assert.Equal({"شماره موقت " & No, "تاريخ 1405/01/03", "شرح سند سند نقد"}, Enumerable.Range(2, 3).Select(Function(C) T.fgList.TextMatrix(0, C) & " " & T.fgList.TextMatrix(1, C)).ToArray())
-                Assert.Equal("شماره دائم", T.fgList.TextMatrix(0, 1))
-            End Sub)
-        Finally
-            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No))
         End Try
     End Sub
 
