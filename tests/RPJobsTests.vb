@@ -186,29 +186,8 @@ Public Class RPJobsTests
         Assert.Equal(2, CInt(TestDb.Scalar("Select lastStatus From RecPay Where DevID = 2 And ReceiveNo = " & No)))
         Assert.Equal("11102:1200000:0 11201:0:1200000", String.Join(" ", SQLLib.SelectX("Select I.AstAccCode, I.DebtPrice, I.CredPrice From A_AccDocItems I Inner Join R_RPStatus S On S.idAutoDoc = I.idAutoDoc Inner Join RecPay R On R.idRP = S.idRP " &
                                                                         "Where R.DevID = 2 And R.ReceiveNo = " & No & " And S.StatusCode = 2 Order By I.DebtPrice Desc").Rows.Cast(Of DataRow).Select(Function(R) R(0) & ":" & CDec(R(1)) & ":" & CDec(R(2)))))
-    End Sub
-
-    ' Types a cell of a classic grid as a user does: starts its editor, writes, ends the edit.
-    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
-        G.Select(Row, Col)
-        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
-        G.EditText = Value
-        Assert.True(G.FinishEditing())
-    End Sub
-
-    ' A received cheque collected on the status change, then its last status deleted from the receipt's status list ("حذف" on "دريافت"): the list shows
-    ' both statuses under the columns' captions, and the deletion takes the collection's voucher with it and puts the cheque back in its first status.
-    <Fact>
-    Public Sub ReceivedChequesLastStatusIsDeletedWithItsVoucherFromTheStatusList()
-        Seeded()
-        Dim No = ChequeReceived("940901", 700000)
-        FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
-            Dim F = CType(G, RP.frmStatusChange)
-            F.txtCheqNo.Text = "940901"
-            Assert.Empty(Shown(Sub() F.cmdLoad.PerformClick()))
-            Assert.Empty(Shown(Sub() F.cnb1.PerformClick()))
-            Assert.Equal({"اتمام عملیات"}, Shown(Sub() F.cmdOk.PerformClick()))
-        End Sub)
+        ' Its last status deleted from the receipt's status list ("حذف" on "دريافت"): the list shows both statuses under the columns' captions,
+        ' and the deletion takes the collection's voucher with it and puts the cheque back in its first status.
         Dim Auto = TestDb.Scalar("Select S.idAutoDoc From R_RPStatus S Inner Join RecPay R On R.idRP = S.idRP Where R.DevID = 2 And R.ReceiveNo = " & No & " And S.StatusCode = 2")
         Dim Day = CStr(TestDb.Scalar("Select StrReceiveDate From RecPay Where DevID = 2 And ReceiveNo = " & No))
         FromRibbon("دريافت", 0, Sub(G)
@@ -226,6 +205,14 @@ Public Class RPJobsTests
             Assert.Equal({"آيا مطمئن هستيد؟"}, Said)
         End Sub)
         Assert.Equal("1 0", BuyConfigJobsTests.Rows("Select lastStatus, (Select Count(*) From A_AccDocItems Where idAutoDoc = " & Auto & ") From RecPay Where DevID = 2 And ReceiveNo = " & No))
+    End Sub
+
+    ' Types a cell of a classic grid as a user does: starts its editor, writes, ends the edit.
+    Private Shared Sub Typed(ByVal G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
+        G.Select(Row, Col)
+        If G.Editor Is Nothing Then Assert.True(G.StartEditing(Row, Col))
+        G.EditText = Value
+        Assert.True(G.FinishEditing())
     End Sub
 
     <Fact>
