@@ -128,8 +128,8 @@ Public Class ConfigJobsTests
         Assert.Equal("1 1 0.5 0", Kept())
     End Sub
 
-    ' The salary voucher's debit accounts of a cost group and its credit accounts: a code that is no account is cleared, a known one brings its
-    ' name; the credit accounts are not saved while one is missing.
+    ' The salary voucher's debit accounts of a cost group and its credit accounts: the field name and its key FName, cancelled in StartEdit, take no
+    ' typing; a code that is no account is cleared, a known one brings its name; the credit accounts are not saved while one is missing.
     <Fact>
     Public Sub SalaryVoucherAccountsAreSavedAndAMissingOneIsRefused()
         Ui.Run(Sub()
@@ -141,13 +141,18 @@ Public Class ConfigJobsTests
             Dim G = Grid(F, "fgList")
             Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 5) = "OverPay")
             Assert.Equal("اضافه كار", G.get_TextMatrix(R, 1))
+            For Each C In {1, 5}
+                G.Select(R, C)
+                Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("x"c))
+                Assert.Null(G.Editor)
+            Next
             BuyConfigJobsTests.Typed(G, R, 2, "99999")
             Assert.Equal("", G.get_TextMatrix(R, 2))
             BuyConfigJobsTests.Typed(G, R, 2, "81102")
             Assert.Equal("هزينه حقوق", G.get_TextMatrix(R, 3))
             Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
         End Sub)
-        Assert.Equal("81102 هزينه حقوق", BuyConfigJobsTests.Rows("Select Ast, DescR From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
+        Assert.Equal("81102 هزينه حقوق اضافه كار", BuyConfigJobsTests.Rows("Select Ast, DescR, FNamef From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
         AssetJobsTests.Screen("پيكربندي", "سند حقوق- حساب بستانكار", Sub(F)
             Dim G = Grid(F, "fgList")
             For R = 2 To G.Rows - 1
@@ -159,23 +164,6 @@ Public Class ConfigJobsTests
             Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
         End Sub)
         Assert.Equal("31101", BuyConfigJobsTests.Rows("Select Distinct Ast From p_DSalaryAcc2"))
-    End Sub
-
-    ' On the salary voucher's debit accounts the field name and its key FName (which the save reads back) are cancelled in StartEdit: a key typed
-    ' on them opens no editor, and the list is saved under its own field.
-    <Fact>
-    Public Sub SalaryDebitFieldNameIsNotTyped()
-        AssetJobsTests.Screen("پيكربندي", "حساب هاي بدهكار سند حقوق", Sub(F)
-            Dim G = Grid(F, "fgList")
-            Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 5) = "OverPay")
-            For Each C In {1, 5}
-                G.Select(R, C)
-                Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("x"c))
-                Assert.Null(G.Editor)
-            Next
-            Assert.Equal({"ثبت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdOk")))
-        End Sub)
-        Assert.Equal("اضافه كار", BuyConfigJobsTests.Rows("Select FNamef From p_DSalaryAcc1 Where FName = N'OverPay' And AstGroupCode = 1"))
     End Sub
 
     ' Two cost groups added below the list (the Down key on its last row) and the first one renamed are saved; one deleted (the Delete key) is gone.

@@ -210,14 +210,17 @@ Public Class SalaryJobsTests
         Filed(Sub(F, P) CType(Box(F, "BankCode"), ComboBox).SelectedValue = Id, 9951, 9952)
     End Sub
 
-    ' Work of the payroll month typed on كاركرد پرسنل for each "code leave": the month's hours less the unpaid leave.
+    ' Work of the payroll month typed on كاركرد پرسنل for each "code leave [absence paid-leave mission]": the month's hours less those hours.
     Friend Shared Sub Worked(ByVal ParamArray Leaves() As String)
         OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
                                               For Each A In Leaves
                                                   Click(F, "m_new")
-                                                  Enter(F, "Pcode", A.Split(" "c)(0))
-                                                  Box(F, "VacNonS").Text = A.Split(" "c)(1)
-                                                  Members.Invoke(Box(F, "VacNonS"), "OnLeave", EventArgs.Empty)
+                                                  Dim V = A.Split(" "c)
+                                                  Enter(F, "Pcode", V(0))
+                                                  For I = 1 To V.Length - 1
+                                                      Box(F, {"VacNonS", "Absence", "VacWithS", "Mision"}(I - 1)).Text = V(I)
+                                                      Members.Invoke(Box(F, {"VacNonS", "Absence", "VacWithS", "Mision"}(I - 1)), "OnLeave", EventArgs.Empty)
+                                                  Next
                                                   Click(F, "m_Save")
                                               Next
                                           End Sub)
@@ -295,17 +298,7 @@ Public Class SalaryJobsTests
     <Fact>
     Public Sub PayrollRunTakesAbsenceOffOnceAndPaysLeaveAndMission()
         TwoEmployees()
-        OnScreen("پرسنلي", "كاركرد پرسنل", Sub(F)
-                                              For Each A In {"9951 113.667  ", "9952  8 8"}
-                                                  Click(F, "m_new")
-                                                  Enter(F, "Pcode", A.Split(" "c)(0))
-                                                  For I = 0 To 2
-                                                      Box(F, {"Absence", "VacWithS", "Mision"}(I)).Text = A.Split(" "c)(I + 1)
-                                                      Members.Invoke(Box(F, {"Absence", "VacWithS", "Mision"}(I)), "OnLeave", EventArgs.Empty)
-                                                  Next
-                                                  Click(F, "m_Save")
-                                              Next
-                                          End Sub)
+        Worked("9951 0 113.667", "9952 0 0 8 8")
         Try
             Assert.Contains("محاسبات با موفقيت انجام شد ", OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save")))
             Assert.Equal({"9951 100000000 50000000 50000000", "9952 60000000 0 60000000"},
