@@ -670,6 +670,7 @@ BEGIN
         INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BaseItemID, BaseItemRow, BatchNo, BatchYear)
         SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, b.ItemRow, b.GoodCode, b.Amount, b.Fee, b.Amount * b.Fee, 1801, @FinancYear, @OkNo, b.Id, b.ItemRow, ISNULL(b.BatchNo, 0), ISNULL(b.BatchYear, @FinancYear)
         FROM GoodRDBase b WHERE b.TypeNo = 1801 AND b.FinancYear = @FinancYear AND b.RDBaseNo = @OkNo
+        EXEC I_spDRInsert @idRD
         -- each invoice line keeps the delivery line it went out on (the supplier summary reads the sales through it)
         UPDATE FactItem1 SET RD_UID = (SELECT d.RD_UID FROM GoodRecDlv d WHERE d.idRD = @idRD AND d.ItemRow = FactItem1.FactRowId AND d.GoodCode = FactItem1.GoodCode)
         WHERE TypeNo = 12 AND FinancYear = @FinancYear AND FactNo = @FactNo
@@ -683,6 +684,7 @@ BEGIN
             INSERT INTO GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, ItemRow, GoodCode, Amount, Fee, Price, BaseTypeNo, BaseYear, BaseNo, BatchNo, BatchYear)
             SELECT @idRD, 2, @FinancYear, @Inv, @RDNo, p.RegID, p.GoodCode, p.ProQty, 0, 0, 1801, @FinancYear, @OkNo, 0, @FinancYear
             FROM S_SalesPromotion p WHERE p.OrderOkID = @InidBase AND p.FactNo = @FactNo AND ISNULL(p.GoodCode, '') <> '' AND p.ProQty > 0
+            EXEC I_spDRInsert @idRD
         END
         INSERT INTO G_GoodBatch (FinancYear, GoodCode, BatchNo, batchDsc)
         SELECT DISTINCT d.BatchYear, d.GoodCode, d.BatchNo, N'-' FROM GoodRecDlv d JOIN GoodRecDlvH h ON h.idRD = d.idRD
@@ -850,6 +852,7 @@ BEGIN
         FROM FactItem1 i JOIN @tblRet t ON t.GoodCode = i.GoodCode AND t.RetQty = i.Amount
         LEFT JOIN GoodRDBase b ON b.TypeNo = 1801 AND b.FinancYear = @Year AND b.RDBaseNo = @OkNo AND b.GoodCode = i.GoodCode
         WHERE i.TypeNo = 13 AND i.FinancYear = @Year AND i.FactNo = @No
+        EXEC I_spDRInsert @idRD
         IF EXISTS (SELECT 1 FROM @dtProdPromotionReturn WHERE ProQty > 0)
         BEGIN
             SET @RDNo = @RDNo + 1
@@ -860,6 +863,7 @@ BEGIN
             SELECT @idRD, 1, @Year, @Inv, @RDNo, (SELECT COUNT(*) FROM @dtProdPromotionReturn x WHERE x.ProQty > 0 AND x.GoodCode <= p.GoodCode), p.GoodCode, p.ProQty, 0, 0, 1801, @Year, @OkNo,
                    ISNULL(p.BatchNo, 0), ISNULL(p.BatchYear, @Year)
             FROM @dtProdPromotionReturn p WHERE p.ProQty > 0
+            EXEC I_spDRInsert @idRD
         END
         SET @OK = 0
     END
@@ -875,8 +879,12 @@ BEGIN
         SET @ErrorMessage = N'برای این فاکتور سند صادر شده است و قابل حذف نیست'
     ELSE
     BEGIN
-        DELETE FROM GoodRecDlv WHERE idRD IN (SELECT idRD FROM GoodRecDlvH WHERE FactType = @TypeNo AND FactYear = @FinancYear AND FactNo = @FactNo)
-        DELETE FROM GoodRecDlvH WHERE FactType = @TypeNo AND FactYear = @FinancYear AND FactNo = @FactNo
+        DECLARE @Y nvarchar(4), @T smallint, @I int, @N int
+        WHILE EXISTS (SELECT 1 FROM GoodRecDlvH WHERE FactType = @TypeNo AND FactYear = @FinancYear AND FactNo = @FactNo)
+        BEGIN
+            SELECT TOP 1 @Y = FinancYear, @T = RDType, @I = InvCode, @N = RDNo FROM GoodRecDlvH WHERE FactType = @TypeNo AND FactYear = @FinancYear AND FactNo = @FactNo
+            EXEC I_spDeleteRecDlv @Y, @T, @I, @N
+        END
         DELETE FROM FactItem1 WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo
         DELETE FROM Fact WHERE TypeNo = @TypeNo AND FinancYear = @FinancYear AND FactNo = @FactNo
         SET @OK = 1

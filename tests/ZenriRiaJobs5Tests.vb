@@ -233,9 +233,12 @@ Public Class ZenriRiaJobs5Tests
 
     ' The order of 9401 to its invoice (Sold): a sale invoice of 7000 by visitor 9402 with its delivery (1803); "چاپ A4 / فاکتور فروش" previews its lines; on
     ' مدیریت فاکتورهای برگشتی 4 x Z9401 is refused (3 sold) and 1 x Z9401 taken back (a return invoice of 1000 and its receipt), then the return deleted there.
+    ' The warehouse's stock (10 of each received) follows: 7 and 8 after the sale, 8 of Z9401 after the return, 7 again once it is deleted.
     <Fact>
     Public Sub OrderIsInvoicedPrintedAndPartReturned()
         Dim No = Sold()
+        Dim Stock = Function() J.Rows("Select GoodCode, Stock From GoodStock Where InvCode = 1 And GoodCode In (N'Z9401', N'Z9402') Order By GoodCode")
+        Assert.Equal({"Z9401 7", "Z9402 8"}, Stock())
         Assert.Equal({"9402 Z9401 3 7000", "9402 Z9402 2 7000"}, J.Rows("Select f.DetailCode2, i.GoodCode, i.Amount, f.FactPrice From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 12 And f.DetailCode1 = 9401 Order By i.GoodCode"))
         Assert.Equal({"1803 Z9401 3", "1803 Z9402 2"}, J.Rows("Select h.TypeNo, d.GoodCode, d.Amount From GoodRecDlvH h Join GoodRecDlv d On d.idRD = h.idRD Where h.RDType = 2 And h.DetailCode = 9401 Order By d.GoodCode"))
         J.Screen(Of FrmSalesManager)("مديريت فروش",
@@ -272,10 +275,12 @@ Public Class ZenriRiaJobs5Tests
                 Assert.Equal({"9401 " & No & " 1000"}, Enumerable.Range(0, L.RowCount).Select(Function(I) String.Format("{0} {1} {2}", L.GetRow(I).Cells("DetailCode1").Value, L.GetRow(I).Cells("BaseFactNo").Value, L.GetRow(I).Cells("Total").Value)))
                 Assert.Equal({"Z9401 1 1000"}, J.Rows("Select i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 13 And f.DetailCode1 = 9401"))
                 Assert.Equal({"1810 Z9401 1"}, J.Rows("Select h.TypeNo, d.GoodCode, d.Amount From GoodRecDlvH h Join GoodRecDlv d On d.idRD = h.idRD Where h.FactType = 13 And h.DetailCode = 9401"))
+                Assert.Equal({"Z9401 8", "Z9402 8"}, Stock())
                 L.Row = 0
                 Assert.Equal({"آیا برای حذف برگشتی مطمئن هستید؟"}, Dialogs.Answering(Sub() J.Click(H, "radMenuItem4")))
             End Sub)
         Assert.Empty(J.Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401"))
+        Assert.Equal({"Z9401 7", "Z9402 8"}, Stock())
     End Sub
 
     ' 005's sales-manager window (انبار, "مدیریت فروش") over the working day: 9401's approved order of 7000, the goods sold on its invoice, no promotion given, the
