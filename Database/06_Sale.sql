@@ -260,7 +260,7 @@ BEGIN
 END
 GO
 -- Request rows of year @FinancYear in branch @InvCode (0 = all), one per good, in the columns of the search grid; Price/Pfprice at the customer's
--- detail-group fee on @CurDate (else the good's sale fee). The caller filters on BaseType, dates, details and CompFlag.
+-- detail-group fee on @CurDate (else the request row's fee, else the good's sale fee). The caller filters on BaseType, dates, details and CompFlag.
 CREATE FUNCTION dbo.SRCH_CustomBaseSearch_nested (@FinancYear nvarchar(4), @CurDate int, @InvCode int)
 RETURNS TABLE
 AS
@@ -269,8 +269,8 @@ SELECT H.idGRDB AS IdGRDB, H.TypeNo AS BaseType, H.FinancYear AS BaseYear, H.RDB
        H.DetailCode1, D1.DetailAccDesc AS DetailDesc1, H.DetailCode2, D2.DetailAccDesc AS DetailDesc2, H.Margin, H.UserCode, H.Description, H.CompFlag,
        NULL AS BBaseYear, NULL AS BBaseNo, NULL AS Desc3, NULL AS FBDetailCode1, NULL AS FBDetailCode2, NULL AS SBDetailCode1, NULL AS SBDetailCode2,
        B.Id AS BaseItemID, B.ItemRow, B.GoodCode, G.GoodName, G.CountUnit, G.SecondUnit, G.UnitsRatio, B.Amount, B.SecondAmount, B.RowDesc,
-       NULL AS BatchYear, NULL AS BatchNo, NULL AS Stock, ISNULL(P.Fee, G.SaleFee) AS Fee, ISNULL(B.Amount, 0) * ISNULL(P.Fee, ISNULL(G.SaleFee, 0)) AS Price, ISNULL(B.Amount, 0) * ISNULL(P.Fee, ISNULL(G.SaleFee, 0)) AS RemPrice,
-       ISNULL(B.Amount, 0) * ISNULL(P.Fee, ISNULL(G.SaleFee, 0)) AS Pfprice, NULL AS GCCount, NULL AS GACount, NULL AS GARPrice
+       NULL AS BatchYear, NULL AS BatchNo, NULL AS Stock, ISNULL(P.Fee, ISNULL(B.Fee, G.SaleFee)) AS Fee, ISNULL(B.Amount, 0) * ISNULL(P.Fee, ISNULL(B.Fee, ISNULL(G.SaleFee, 0))) AS Price, ISNULL(B.Amount, 0) * ISNULL(P.Fee, ISNULL(B.Fee, ISNULL(G.SaleFee, 0))) AS RemPrice,
+       ISNULL(B.Amount, 0) * ISNULL(P.Fee, ISNULL(B.Fee, ISNULL(G.SaleFee, 0))) AS Pfprice, NULL AS GCCount, NULL AS GACount, NULL AS GARPrice
 FROM GRDBHeader H
 JOIN GoodRDBase B ON B.TypeNo = H.TypeNo AND B.FinancYear = H.FinancYear AND B.RDBaseNo = H.RDBaseNo
 LEFT JOIN Good G ON G.GoodCode = B.GoodCode
