@@ -68,7 +68,8 @@ Public Class InvSaleJobs2Tests
                              End Sub)
     End Sub
     ' Automatic invoices (frmFactAuto) for two orders of customer 9403 (ZenriRiaJobs5Tests.Entered) saved and approved on 011's sales manager: in the
-    ' search (بازيابي) each request's row is ticked with Space on its tick cell, and each request gets its sale invoice.
+    ' search (بازيابي) each request's lines are priced at their own fees, each request's row is ticked with Space on its tick cell and taken at its
+    ' price, and each request gets its sale invoice.
     <Fact>
     Public Sub AutomaticInvoicesAreIssuedForRequestsTickedWithSpace()
         ZenriRiaJobs5Tests.Entered()
@@ -84,21 +85,24 @@ Public Class InvSaleJobs2Tests
                 Dialogs.Answering(Sub() ZenriRiaJobsTests.Click(M, "radMenuItem7"))
             Next
         End Sub)
-        Dim Listed As String() = Nothing
+        Dim Listed As String() = Nothing, Priced As String() = Nothing
         MainTests.FromRibbon("فروش", "صدور فاکتور", Sub(F)
             Dim A = CType(F, Sale.frmFactAuto)
             Dialogs.Answering(Of Sale.frmCustomBaseSearchNested)(Sub() A.cmdLoadData.PerformClick(), Sub(S)
                 S.CmdFilter.PerformClick()
+                ' Good, quantity, fee (في), price (مبلغ) and invoice price (مبلغ پيش فاكتور) of each request line.
+                Priced = Enumerable.Range(1, S.fgList.Rows - 1).Where(Function(R) Not S.fgList.get_IsSubtotal(R)).Select(Function(R) String.Join(" ", {18, 15, 26, 28, 33}.Select(Function(Cl) S.fgList.get_TextMatrix(R, Cl)))).ToArray
                 For Each I In Enumerable.Range(1, S.fgList.Rows - 1).Where(Function(R) S.fgList.get_IsSubtotal(R))
                     S.fgList.Select(I, 1)
                     Members.Invoke(S.fgList, "OnKeyDown", New KeyEventArgs(Keys.Space))
                 Next
                 S.cmdOk.PerformClick()
             End Sub)
-            Listed = Enumerable.Range(1, A.flxGRDB.Rows - 1).Select(Function(I) A.flxGRDB.get_TextMatrix(I, 4)).ToArray
+            Listed = Enumerable.Range(1, A.flxGRDB.Rows - 1).Select(Function(I) A.flxGRDB.get_TextMatrix(I, 4) & " " & A.flxGRDB.get_TextMatrix(I, 10)).ToArray
             Assert.Equal({"صدور فاکتور انجام شد"}, Dialogs.Answering(Sub() A.cmdCalculate.PerformClick()).Select(Function(T) T.Trim))
         End Sub)
-        Assert.Equal({"مشتري دوم", "مشتري دوم"}, Listed)
+        Assert.Equal({"Z9401 1 1000 1000 1000", "Z9402 1 2000 2000 2000", "Z9401 2 1000 2000 2000", "Z9402 1 2000 2000 2000"}, Priced)
+        Assert.Equal({"مشتري دوم 3000", "مشتري دوم 4000"}, Listed)
         Assert.Equal({"3000", "4000"}, ZenriRiaJobsTests.Rows("Select FactPrice From Fact Where TypeNo = 12 And DetailCode1 = 9403 Order By FactPrice"))
     End Sub
     ' Batches (frmBatch): a good's batch is refused without its number, saved once confirmed with its description, code and
