@@ -362,7 +362,7 @@ BEGIN
     INSERT INTO P_Fish (Yeeaar, Moonth, Pcode, OrderId, CostCode, DepId, AstGroupCode, idJobCode, Account, InsurBranch, TaxBranch,
                         FixSalary, WorkDays, WorkPay, OverPay, NightPay, FridayPay, AbsenceDed, NCIn, NCOut, Advance)
     SELECT @Y, @M, A.Pcode, O.OrderId, O.CostCode, O.DepId, O.AstGroupCode, O.idJobCode, P.Account, P.InsurBranch, P.TaxBranch,
-           S.Fix, A.[Work] * 30 / @H, S.Fix * (A.[Work] + ISNULL(A.vacwiths, 0) + ISNULL(A.mision, 0) + ISNULL(A.absence, 0)) / @H,
+           S.Fix, (A.[Work] + ISNULL(A.vacwiths, 0) + ISNULL(A.mision, 0)) * 30 / @H, S.Fix * (A.[Work] + ISNULL(A.vacwiths, 0) + ISNULL(A.mision, 0) + ISNULL(A.absence, 0)) / @H,
            S.Fix / @H * ISNULL(A.[Over], 0) * ISNULL(C.CoeOver, 1.4),
            S.Fix / @H * ISNULL(A.night, 0) * ISNULL(C.CoeNight, 0.35),
            S.Fix / @H * ISNULL(A.Friday, 0) * ISNULL(C.CoeFriday, 0.4),

@@ -295,14 +295,15 @@ Public Class SalaryJobsTests
 
     ' The run pays the hours the work sheet keeps apart once each: worked, paid leave and mission paid, the absence paid and taken off again by
     ' the seeded CoeAbsence 1. Half a month absent pays about half the month; 8 h paid leave and 8 h mission pay the whole order.
+    ' The work days (the insurance list's days) count the paid hours but not the absence: half a month and the whole month.
     <Fact>
     Public Sub PayrollRunTakesAbsenceOffOnceAndPaysLeaveAndMission()
         TwoEmployees()
         Worked("9951 0 113.667", "9952 0 0 8 8")
         Try
             Assert.Contains("محاسبات با موفقيت انجام شد ", OnScreen("حقوق و دستمزد", "محاسبات حقوق", Sub(F) Click(F, "m_save")))
-            Assert.Equal({"9951 100000000 50000000 50000000", "9952 60000000 0 60000000"},
-                         Lines("Select Pcode, Round(WorkPay, 0), Round(AbsenceDed, 0), Round(GrossPay, 0) From P_Fish Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+            Assert.Equal({"9951 100000000 50000000 50000000 15", "9952 60000000 0 60000000 30"},
+                         Lines("Select Pcode, Round(WorkPay, 0), Round(AbsenceDed, 0), Round(GrossPay, 0), Round(WorkDays, 2) From P_Fish Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
         Finally
             SQLLib.ExecuteX("Delete From P_Fish Where Yeeaar = 1405 And Moonth = 1 Delete From P_Action Where Pcode In (9951, 9952) Update P_CalcMonth Set Yeeaar = 1404, Moonth = 12")
         End Try
