@@ -1091,8 +1091,8 @@ class Engine
         }
         return "(" + string.Join(", ", outCols) + ")";
     }
-    // Date columns keep one text form (as SQL Server converts on the way in), so they compare and sort as dates.
-    void DateTriggers(string table, bool temp)
+    // Date columns keep one text form (as SQL Server converts on the way in), so they compare and sort as dates; '' given for an integer column is stored as 0, as SQL Server converts it.
+    void ColumnTriggers(string table, bool temp)
     {
         var cols = new List<(string n, string ty)>();
         using (var c = cn.CreateCommand())
@@ -1107,6 +1107,15 @@ class Engine
             string tq = Translator.Quote(table), cq = Translator.Quote(n), conv = $"tsql_convert('{bn}', NEW.{cq})";
             foreach (var ev in new[] { "INSERT", $"UPDATE OF {cq}" })
                 Exec($"CREATE {(temp ? "TEMP " : "")}TRIGGER IF NOT EXISTS {Translator.Quote("__dt_" + table + "_" + n + "_" + ev[0])} AFTER {ev} ON {tq} FOR EACH ROW WHEN NEW.{cq} IS NOT NULL AND NEW.{cq} IS NOT {conv} BEGIN UPDATE {tq} SET {cq} = {conv} WHERE rowid = NEW.rowid; END");
+        }
+        var ints = cols.Where(c => c.ty.Contains("INT", StringComparison.OrdinalIgnoreCase)).Select(c => Translator.Quote(c.n)).ToList();
+        if (ints.Count == 0) return;
+        string tb = Translator.Quote(table), when = string.Join(" OR ", ints.Select(c => $"NEW.{c} = ''")), body = string.Concat(ints.Select(c => $"UPDATE {tb} SET {c} = 0 WHERE rowid = NEW.rowid AND {c} = ''; "));
+        foreach (var ev in new[] { "INSERT", $"UPDATE OF {string.Join(", ", ints)}" })
+        {
+            string tn = Translator.Quote("__int_" + table + "_" + ev[0]);
+            Exec($"DROP TRIGGER IF EXISTS {tn}");
+            Exec($"CREATE {(temp ? "TEMP " : "")}TRIGGER {tn} AFTER {ev} ON {tb} FOR EACH ROW WHEN {when} BEGIN {body}END");
         }
     }
 
@@ -1184,7 +1193,7 @@ class Engine
             var name = Translator.NameText(t[a + 2]); var nm = t[a + 2].Last;
             bool temp = nm.StartsWith("#");
             Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b, out _)}");
-            DateTriggers(nm, temp);
+            ColumnTriggers(nm, temp);
             if (temp && frame.Proc != "") frame.Temps.Add(nm);
             return;
         }
@@ -1238,7 +1247,7 @@ class Engine
                 {
                     var body = TableBody(t, x, y, out _);
                     Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
-                    DateTriggers(t[a + 2].Last, false);
+                    ColumnTriggers(t[a + 2].Last, false);
                 }
             }
             else if (t[k].Is("ADD") && TopLevel(t, k, b, "DEFAULT") is int df && df > 0 && TopLevel(t, df, b, "FOR") is int fo && fo > 0)
