@@ -303,15 +303,15 @@ Public Class InvSaleJobsTests
                              End Sub)
     End Sub
 
-    ' Persons ("code name position [date]") of customer Company typed into the blank row of the persons' window (the persons button of
+    ' Persons ("code name position [date]") typed into the blank row of the persons' window (the persons button of
     ' 012's "سهامداران"; 006's customer screen hides its own), under its columns' captions: the code inserts the person, the rest is kept as the user moves on to the new blank row.
-    Friend Shared Sub CompanyPersons(ByVal Company As String, ByVal ParamArray Persons As String())
+    ' The window opened again lists them, and a person Deleted there leaves the others listed.
+    Friend Shared Sub CompanyPersons(ByVal Deleted As String, ByVal ParamArray Persons As String())
         MaliJobsTests.FromRibbon("سهامداران",
                              Sub(F As Object)
                                  F.cmdPersonel.PerformClick()
                                  Dim P As Object = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmCompanyPersonels")
                                  Try
-                                     P.txtCompanyCode.Text = Company
                                      Dim G As Object = Members.Field(P, "_vsfCompanyPersonels")
                                      Assert.Equal({"كد", "نام", "سمت", "تاريخ", "اعتبار"}, Enumerable.Range(1, 5).Select(Function(C) CStr(G.get_TextMatrix(0, C))).ToArray)
                                      For Each S In Persons
@@ -323,6 +323,20 @@ Public Class InvSaleJobsTests
                                                                             G.Select(G.Rows - 1, 1)
                                                                         End Sub))
                                      Next
+                                 Finally
+                                     P.Close()
+                                 End Try
+                                 F.cmdPersonel.PerformClick()
+                                 P = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmCompanyPersonels")
+                                 Try
+                                     Dim G As Object = Members.Field(P, "_vsfCompanyPersonels"), Codes = Persons.Select(Function(S) S.Split(" "c)(0))
+                                     Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.get_TextMatrix(I, 1))).ToList
+                                     Assert.Empty(Codes.Except(Listed()))
+                                     If Deleted IsNot Nothing Then
+                                         G.Select(Listed().IndexOf(Deleted) + 1, 1)
+                                         Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
+                                         Assert.Equal({Deleted}, Codes.Except(Listed()))
+                                     End If
                                  Finally
                                      P.Close()
                                  End Try
@@ -378,10 +392,10 @@ Public Class InvSaleJobsTests
     Public Sub PersonJoinsTheChosenSetAndAnUnknownCodeIsRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID = 9181 Delete From S_CompanySets Where SetID = 918")
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9181, 9182) Delete From S_CompanySets Where SetID = 918")
                End Sub)
         CompanySets("918 مجموعه جنوب")
-        CompanyPersons("9201", "9181 كريمي خريدار 1405/01/10")
+        CompanyPersons("9182", "9181 كريمي خريدار 1405/01/10", "9182 صالحي حسابدار")
         Opened("فروش", "تخصيص پرسنل به مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmPersonelSets), G = P.vsfSetsPersonels

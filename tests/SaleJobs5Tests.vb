@@ -113,7 +113,7 @@ Public Class SaleJobs5Tests
                    SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985")
                End Sub)
         InvSaleJobsTests.CompanySets("985 مجموعه مركز")
-        InvSaleJobsTests.CompanyPersons("9201", "9853 رحيمي خريدار", "9854 نادري انباردار")
+        InvSaleJobsTests.CompanyPersons(Nothing, "9853 رحيمي خريدار", "9854 نادري انباردار")
         Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).Where(Function(X) X <> "").ToArray
         ' both join the set, typed by code into its list
         MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
