@@ -107,6 +107,25 @@ Public Class RPJobs2Tests
                    End Try
                End Sub)
     End Sub
+    ' A voucher on the seeded bank and received-cheques accounts, which ask the cost centre only (as the accounts screen stores level 2 ticked),
+    ' typed on 007's "صدور سند" with its cost centre is saved.
+    <Fact>
+    Public Sub VoucherOnTheSeededAccountsIsSaved()
+        Dim No = 0
+        RPJobsTests.FromMali(Sub(F)
+            F.TempDocNo.Text = "جديد"
+            Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
+            F.DocDesc.Text = "واريز چك"
+            For Each C In {Tuple.Create(1, 1, "11102"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "واريز"), Tuple.Create(1, 7, "7000"),
+                           Tuple.Create(2, 1, "11201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "وصول چك"), Tuple.Create(2, 8, "7000")}
+                Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+            Next
+            Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+            No = CInt(F.TempDocNo.Text)
+        End Sub)
+        Assert.Equal("11102:1001:7000:0 11201:1001:0:7000", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By DebtPrice Desc").Rows.Cast(Of DataRow).
+                                                                   Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
+    End Sub
     ' The draft manager as the voucher entry's toolbar opens it: a voucher taken into drafts by its number (a reversed range is refused),
     ' listed under its draft number, then turned back into a new temporary voucher with the same lines.
     <Fact>
