@@ -5,7 +5,8 @@ Imports Xunit
 Public Class AssetImportDataTests
     ' AssetJobs4Tests' asset goods; two computers received, then two deliveries of one each on 013's delivery screen: "ورود اطلاعات حواله های انبار" over
     ' the year lists a unit of each delivery with its number and year, and the second one clicked shows its delivery on the panel; a range before them shows
-    ' the screen's "nothing found". Both then selected, their goods added as asset names, the panel filled (class, purchase kind, place, custodian, receiver,
+    ' the screen's "nothing found". Both then selected, their goods added as asset names (94010001, next in the asset category, is held by a good of
+    ' another category typed on 013's "معرفي كالا", so the name takes 94010002), the panel filled (class, purchase kind, place, custodian, receiver,
     ' price, scrap value, a cost centre: a detail account of class type 4 entered on 013) and applied, and saved: two assets in use with their delivery and the values typed.
     <Fact>
     Public Sub DeliveriesAreListedAsAssetsToTakeIn()
@@ -22,6 +23,7 @@ Public Class AssetImportDataTests
         End Sub)
         GoodInOutTests.Entered("رسيد انبار", "", "96010001", "2")
         Dim D = {GoodInOutTests.Entered("حواله انبار", "", "96010001", "1"), GoodInOutTests.Entered("حواله انبار", "", "96010001", "1")}
+        InvAccJobsTests.GoodEntered("94010001", "چاپگر رنگي", 9601)
         AssetJobsTests.Screen("اموال", "ورود مشخصات اموال و دارایی", Sub(F)
             Dim Prop = Function(N As String) F.GetType.GetProperty(N, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(F)
             Dim G = CType(Prop("EqGrid"), DevExpress.XtraGrid.Views.Grid.GridView)
@@ -53,5 +55,6 @@ Public Class AssetImportDataTests
         Dim Day = TestDb.Scalar("Select RDDate From GoodRecDlvH Where RDType = 2 And RDNo = " & D(0)).ToString
         Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي اداره مركزي در حال استفاده طبقه دوم آقاي امين " & Day & " 15000000 15000000 1001 " & N & " 1405 1000000").ToArray,
                      BuyConfigJobsTests.Rows("Select mc, zclb, zjfs, sybm, syqk, cfdd, bgry, rzrq, dj, zcyz, DetailCode, rdnouse, yearrdnouse, valdispose From As_zcMain Order By rdnouse").Split({" | "}, StringSplitOptions.None))
+        Assert.Equal("94010002 رايانه روميزي", BuyConfigJobsTests.Rows("Select GoodCode, GoodName From Good Where CatCode = 9401"))
     End Sub
 End Class

@@ -156,10 +156,11 @@ Namespace Asset.BaseClass
             Return Ds("SELECT GoodCode FROM Good WHERE GoodCode = @p0", GoodCode).Tables(0).Rows.Count > 0
         End Function
 
-        ' A new asset name: a good under the first category of class 4, coded after the highest code there; -1 (with the error pushed) when there is no such category.
+        ' A new asset name: a good under the first category of class 4, coded after the highest code there, past the codes other goods hold; -1 (with the error pushed) when there is no such category.
         Public Function AssetGoodInsert(ByVal Name As String, ByVal Unit As String, ByVal Trans As SqlTransaction) As Integer
-            AssetGoodInsert = Exec("INSERT INTO Good (GoodCode, GoodName, CountUnit, CatCode) SELECT CAST(ISNULL(MAX(CAST(g.GoodCode AS bigint)), c.CatCode * 10000) + 1 AS nvarchar(30)), @p0, @p1, c.CatCode" &
-                        " FROM (SELECT MIN(CatCode) AS CatCode FROM GoodCategory WHERE CatclassCode = 4) c LEFT JOIN Good g ON g.CatCode = c.CatCode WHERE c.CatCode IS NOT NULL GROUP BY c.CatCode", Trans, Name, Unit)
+            AssetGoodInsert = Exec("INSERT INTO Good (GoodCode, GoodName, CountUnit, CatCode) SELECT TOP 1 CAST(k.n + 1 AS nvarchar(30)), @p0, @p1, m.CatCode" &
+                        " FROM (SELECT c.CatCode, ISNULL(MAX(CAST(g.GoodCode AS bigint)), c.CatCode * 10000) AS n FROM (SELECT MIN(CatCode) AS CatCode FROM GoodCategory WHERE CatclassCode = 4) c LEFT JOIN Good g ON g.CatCode = c.CatCode WHERE c.CatCode IS NOT NULL GROUP BY c.CatCode) m" &
+                        " JOIN (SELECT TRY_CAST(GoodCode AS bigint) AS n FROM Good UNION SELECT CatCode * 10000 FROM GoodCategory) k ON k.n >= m.n WHERE NOT EXISTS (SELECT 1 FROM Good WHERE GoodCode = CAST(k.n + 1 AS nvarchar(30))) ORDER BY k.n", Trans, Name, Unit)
             If AssetGoodInsert = 0 Then SQLLib.PushErr("گروه کالای طبقه اموال تعریف نشده است") : AssetGoodInsert = -1
         End Function
 
