@@ -4,12 +4,12 @@ Public Module Message
         msgSaveChanges = 100
     End Enum
 
-    ' The coded messages (Msg and eMsg): 1/2 saved or not, 3 delete?, 4/5 deleted or not, 7 exit?, 12 unsaved changes,
+    ' The coded messages (Msg and eMsg): 1/2 saved or not, 3 delete?, 4/5 deleted or not, 7 exit?, 12 unsaved changes, 20 no connection, 21 new voucher?,
     ' 14 no write, 15 no modify, 16 no delete, 17 no access.
     Public Enum enmMssg
         SaveComplete = 1
         SaveNotComplete = 2
-        ConectionFail = 21
+        ConectionFail = 20
         InvalidCode = 22
         NoEnoughFacility = 23
         NormalString = 24
@@ -78,7 +78,8 @@ Public Module Message
             Case 15 : Return "شما اجازه اصلاح نداريد."
             Case 16 : Return "شما اجازه حذف نداريد."
             Case 17 : Return "شما اجازه دسترسي به اين قسمت را نداريد."
-            Case 21 : Return "خطا در برقراري ارتباط با سرور"
+            Case 20 : Return "خطا در برقراري ارتباط با سرور"
+            Case 21 : Return "آيا مي خواهيد سند جديد صادر كنيد ؟"
             Case 22 : Return "كد نامعتبر است."
             Case 23 : Return "امكانات لازم براي اين عمل وجود ندارد."
             Case 25 : Return ".انبار را وارد كنيد"

@@ -250,7 +250,8 @@ Public Module Pub1
         Duplicate = 4
         Find = 5
         Search = 5
-        frmStateSave = 6
+        ' After a delete or "جديد" (frmDocumentRecodring): the form cleared, its number box open, as Browsing.
+        frmStateSave = 1
     End Enum
 
     Public Enum enmAccTreeComState

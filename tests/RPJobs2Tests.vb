@@ -108,7 +108,7 @@ Public Class RPJobs2Tests
                End Sub)
     End Sub
     ' A voucher on the seeded bank and received-cheques accounts, which ask the cost centre only (as the accounts screen stores level 2 ticked),
-    ' typed on 007's "صدور سند" with its cost centre is saved.
+    ' typed on 007's "صدور سند" with its cost centre is saved, and a second one after "جديد".
     <Fact>
     Public Sub VoucherOnTheSeededAccountsIsSaved()
         Dim No = 0
@@ -122,8 +122,17 @@ Public Class RPJobs2Tests
             Next
             Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
             No = CInt(F.TempDocNo.Text)
+            ' "جديد" clears the screen for the next voucher, its number box open.
+            Assert.Equal({"آيا مي خواهيد سند جديد صادر كنيد ؟"}, MaliJobsTests.Yes(Sub() F.cmdNew.PerformClick()))
+            Assert.True(F.TempDocNo.Enabled)
+            Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
+            For Each C In {Tuple.Create(1, 1, "81101"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "هزينه"), Tuple.Create(1, 7, "3500"),
+                           Tuple.Create(2, 1, "32201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "پرداخت"), Tuple.Create(2, 8, "3500")}
+                Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+            Next
+            Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
         End Sub)
-        Assert.Equal("11102:1001:7000:0 11201:1001:0:7000", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = " & No & " Order By DebtPrice Desc").Rows.Cast(Of DataRow).
+        Assert.Equal("11102:1001:7000:0 11201:1001:0:7000 81101:1001:3500:0 32201:1001:0:3500", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo In (" & No & ", " & No + 1 & ") Order By TempDocNo, DebtPrice Desc").Rows.Cast(Of DataRow).
                                                                    Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
     End Sub
     ' The draft manager as the voucher entry's toolbar opens it: a voucher taken into drafts by its number (a reversed range is refused),
