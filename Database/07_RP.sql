@@ -108,7 +108,7 @@ CREATE TABLE RecPay (
     StatusDate int NULL,
     StrStatusDate nvarchar(10) NULL,
     lastStatus smallint NULL,
-    SerialNo nvarchar(50) NULL,
+    SerialNo nvarchar(50) NULL DEFAULT '',
     BankName nvarchar(100) NULL,
     CheqStatus smallint NULL,
     DetailCode2 int NULL DEFAULT 0,
