@@ -122,6 +122,8 @@ Public Class RPJobsTests
             Row(F, 9401, "مشتري نقدي", 250000, "قسط دوم")
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
             Assert.Equal("11101:0:750000:0 11301:9401:0:500000 11301:9401:0:250000", Voucher(F))
+            Assert.Empty(Shown(Sub() F.cmdLast.PerformClick()))
+            Assert.Equal("دريافت نقدي فروشگاه 750000", F.Description.Text & " " & CDec(F.ntxtPrice.Value))
         End Sub)
     End Sub
 
