@@ -54,6 +54,7 @@ Partial Friend Class frmRecPay_new
                 RPDsc.Enabled = True
                 ReceiveDate.Enabled = True
                 DeviceType.Enabled = True
+                DetailCode1.Enabled = True
                 MaliatPrice.Enabled = True
                 ntxtPrice.Enabled = True
                 TempDocNo.Enabled = True
