@@ -94,7 +94,7 @@ Public Class RPJobsTests
         F.txtRPID.Text = RPID.ToString()
         Members.Invoke(F, "txtRPID_Validating", F.txtRPID, New System.ComponentModel.CancelEventArgs())
         Assert.Equal(RPID, CInt(F.RPDsc.Value))
-        Assert.True(F.DetailCode1.Visible)
+        Assert.True(F.DetailCode1.Visible And F.DetailCode1.Enabled)
         Assert.Empty(Searched(F, Payer))
         Members.Invoke(F, "DetailCode1_Leave", F.DetailCode1, EventArgs.Empty)
         F.RowPrice.Value = Price
@@ -124,6 +124,14 @@ Public Class RPJobsTests
             Assert.Equal("11101:0:750000:0 11301:9401:0:500000 11301:9401:0:250000", Voucher(F))
             Assert.Empty(Shown(Sub() F.cmdLast.PerformClick()))
             Assert.Equal("دريافت نقدي فروشگاه 750000", F.Description.Text & " " & CDec(F.ntxtPrice.Value))
+            ' "جديد", an empty number and Enter: a second receipt typed and saved on the same window.
+            Assert.Empty(Shown(Sub() F.cmdNew.PerformClick()))
+            Assert.Empty(Shown(Sub() Members.Invoke(F, "ReceiveNo_KeyDown", F.ReceiveNo, New KeyEventArgs(Keys.Enter))))
+            F.ntxtPrice.Value = 300000
+            F.Branch.SelectedIndex = 0
+            Row(F, 9401, "مشتري نقدي", 300000, "قسط سوم")
+            Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("11101:0:300000:0 11301:9401:0:300000", Voucher(F))
         End Sub)
     End Sub
 
