@@ -113,24 +113,24 @@ Public Class RPJobs2Tests
     Public Sub VoucherOnTheSeededAccountsIsSaved()
         Dim No = 0
         RPJobsTests.FromMali(Sub(F)
+            ' A new voucher (Enter on "جديد" in the number box) with its description and lines, saved.
+            Dim Saved = Sub(Desc As String, Lines As Tuple(Of Integer, Integer, String)())
+                            Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
+                            F.DocDesc.Text = Desc
+                            For Each C In Lines
+                                Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
+                            Next
+                            Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+                        End Sub
             F.TempDocNo.Text = "جديد"
-            Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
-            F.DocDesc.Text = "واريز چك"
-            For Each C In {Tuple.Create(1, 1, "11102"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "واريز"), Tuple.Create(1, 7, "7000"),
-                           Tuple.Create(2, 1, "11201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "وصول چك"), Tuple.Create(2, 8, "7000")}
-                Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
-            Next
-            Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+            Saved("واريز چك", {Tuple.Create(1, 1, "11102"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "واريز"), Tuple.Create(1, 7, "7000"),
+                               Tuple.Create(2, 1, "11201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "وصول چك"), Tuple.Create(2, 8, "7000")})
             No = CInt(F.TempDocNo.Text)
             ' "جديد" clears the screen for the next voucher, its number box open.
             Assert.Equal({"آيا مي خواهيد سند جديد صادر كنيد ؟"}, MaliJobsTests.Yes(Sub() F.cmdNew.PerformClick()))
             Assert.True(F.TempDocNo.Enabled)
-            Dialogs.Answering(Sub() Members.Invoke(F, "TempDocNo_KeyDown", F.TempDocNo, New KeyEventArgs(Keys.Enter)))
-            For Each C In {Tuple.Create(1, 1, "81101"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "هزينه"), Tuple.Create(1, 7, "3500"),
-                           Tuple.Create(2, 1, "32201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "پرداخت"), Tuple.Create(2, 8, "3500")}
-                Assert.Empty(Dialogs.Answering(Sub() Typed(F.fgList, C.Item1, C.Item2, C.Item3)))
-            Next
-            Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+            Saved("پورسانت", {Tuple.Create(1, 1, "81101"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "هزينه"), Tuple.Create(1, 7, "3500"),
+                              Tuple.Create(2, 1, "32201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "پرداخت"), Tuple.Create(2, 8, "3500")})
         End Sub)
         Assert.Equal("11102:1001:7000:0 11201:1001:0:7000 81101:1001:3500:0 32201:1001:0:3500", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo In (" & No & ", " & No + 1 & ") Order By TempDocNo, DebtPrice Desc").Rows.Cast(Of DataRow).
                                                                    Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))

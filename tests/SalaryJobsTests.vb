@@ -218,8 +218,9 @@ Public Class SalaryJobsTests
                                                   Dim V = A.Split(" "c)
                                                   Enter(F, "Pcode", V(0))
                                                   For I = 1 To V.Length - 1
-                                                      Box(F, {"VacNonS", "Absence", "VacWithS", "Mision"}(I - 1)).Text = V(I)
-                                                      Members.Invoke(Box(F, {"VacNonS", "Absence", "VacWithS", "Mision"}(I - 1)), "OnLeave", EventArgs.Empty)
+                                                      Dim B = Box(F, {"VacNonS", "Absence", "VacWithS", "Mision"}(I - 1))
+                                                      B.Text = V(I)
+                                                      Members.Invoke(B, "OnLeave", EventArgs.Empty)
                                                   Next
                                                   Click(F, "m_Save")
                                               Next
