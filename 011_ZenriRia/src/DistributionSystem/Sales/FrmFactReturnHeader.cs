@@ -197,6 +197,8 @@ f.FactDate between  @FDate and @TDate" + (strwer??""));
                         {
                             MessageBox.Show(parameters[1].Value.ToString()); return;
                         }
+                        LoadOrder();
+                        return;
                         SqlParameter[] parameters2 = new SqlParameter[5];
                         for (int i = 0; i < parameters2.Length; i++)
                             parameters2[i] = new SqlParameter();
