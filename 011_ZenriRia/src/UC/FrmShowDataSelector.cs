@@ -1,5 +1,6 @@
 using System;
 using System.Data;
+using System.Linq;
 using System.Windows.Forms;
 using JMPUB;
 using Janus.Windows.GridEX;
@@ -292,6 +293,8 @@ select email from CompanyPersonIdent  group by email) aa where isnull(email,'')<
                     from myRow in dvindex.AsEnumerable()
                     where myRow.Field<int>("rowid") == index
                     select myRow;
+                if (!query.Any())
+                    return false;
                 tsearch = query.CopyToDataTable();
 
                 rowindex = index;
@@ -386,6 +389,8 @@ select email from CompanyPersonIdent  group by email) aa where isnull(email,'')<
                                     }
                                 }
                             }
+                            if (ss1.Length == 0)
+                                return;
                             dtselect = dtt;
                             id = ss1.Remove(ss1.Length - 1, 1);
                             value = sss.Remove(sss.Length - 1, 1);
