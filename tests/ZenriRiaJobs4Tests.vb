@@ -96,6 +96,8 @@ Public Class ZenriRiaJobs4Tests
                         For Each P In {({"انتخاب مشمولین", "1"}), ({"انتخاب کالا", "Z9401"})}
                             Dialogs.Answering(Of ZenriRia.UC.FrmShowDataSelector)(Sub() J.Btn(D, P(0)).PerformClick(),
                                 Sub(S)
+                                    J.Click(S, "uiButton1")
+                                    Assert.True(S.Visible)
                                     Dim G = CType(Members.Field(S, "gridEX1"), Janus.Windows.GridEX.GridEX)
                                     ClickCell(G, Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("ID").Value).Trim = P(1)), 0)
                                     J.Click(S, "uiButton1")

@@ -261,7 +261,10 @@ Public Class ZenriRiaJobs5Tests
             Sub(H)
                 Dialogs.Answering(Of FrmFactReturnEntry)(Sub() J.Click(H, "radMenuItem2"),
                     Sub(E)
-                        J.Pick(CType(Members.Field(CType(Members.Field(E, "ucDS"), UCSelector), "btnSelect"), Button), "1")
+                        Dim DS = CType(Members.Field(E, "ucDS"), UCSelector)
+                        J.Pick(CType(Members.Field(DS, "btnSelect"), Button), "1")
+                        CType(Members.Field(DS, "btnUp"), Button).PerformClick()
+                        Assert.Equal("1", DS.ID.Trim)
                         J.Pick(CType(Members.Field(CType(Members.Field(E, "ucCustomer"), UCSelector), "btnSelect"), Button), "9401")
                         Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
                         Dim Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")
