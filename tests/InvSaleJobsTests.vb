@@ -639,7 +639,7 @@ Public Class InvSaleJobsTests
     End Sub
 
     ' Account definition (frmAccDefinition): the balance-sheet groups and the first group's subgroups show as buttons and its
-    ' totals in the grid; a total added to the subgroup and a detail account added to that total show in the grids.
+    ' totals in the grid; a total added to the subgroup and a detail account added to that total show in the grids; a category without groups clears them.
     <Fact>
     Public Sub AccountDefinitionAddsATotalAndItsDetailAccount()
         Ui.Run(Sub()
@@ -665,6 +665,9 @@ Public Class InvSaleJobsTests
                                                                                                                      A.cmdSave.PerformClick()
                                                                                                                  End Sub))
                                  Assert.Equal("119001", D.fgAccDetails.get_TextMatrix(1, 0))
+                                 D._cmdCat_2.Checked = True ' the third category has no groups: the first one's buttons go and cannot be deleted
+                                 Assert.False(D.cmdGrpType(0).Visible)
+                                 Assert.False(D._cmdDel_0.Enabled)
                              End Sub)
         Assert.Equal({"1190 11 119001"}, Rows("Select T.TotalAccCode, T.SubGrpCode, A.AstAccCode From A_TotalAccIdent T Join A_AstAccIdent A On A.TotalAccCode = T.TotalAccCode Where T.TotalAccCode = 1190"))
     End Sub

@@ -556,8 +556,8 @@ HandleErr:
 
   ''' <summary>
   ''' Builds one radio button per row of strSQL. The first row reuses the button at index 0, and
-  ''' each later row gets a new button placed 375 twips lower. Type_ 0 fills the group column and
-  ''' Type_ 1 fills the subgroup column. An empty result jumps to No_Rec, which disables the buttons
+  ''' each later row gets a new button placed 375 twips lower. Type_ EnuAccGroup fills the group column and
+  ''' EnuAccSubGroup the subgroup column. An empty result jumps to No_Rec, which disables the buttons
   ''' of the dependent levels.
   ''' </summary>
   Public Sub CreateButtoms(ByRef strSQL As String, ByRef Type_ As JMPUB.Pub1.EnmAccLevel, Optional ByRef ActiveBtn As Short = 0)
@@ -675,7 +675,7 @@ HandleErr:
     End Select
 No_Rec:
     Select Case Type_
-      Case 0 'AccGroup
+      Case JMPUB.Pub1.EnmAccLevel.EnuAccGroup 'AccGroup
         ObjectNothing(0)
         ObjectNothing(1)
         'DelGroupType
@@ -688,7 +688,7 @@ No_Rec:
           cmdUpdate.Item(Index).Enabled = False
         Next Index
         Exit Sub
-      Case 1 'AccSubGroup
+      Case JMPUB.Pub1.EnmAccLevel.EnuAccSubGroup 'AccSubGroup
         ObjectNothing(1)
         'DelSubGroup
         cmdDel.Item(1).Enabled = False
