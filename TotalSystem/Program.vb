@@ -11,8 +11,8 @@ Module Program
         Application.SetCompatibleTextRenderingDefault(False)
         ' An error a screen does not handle is shown and the program goes on, as WinForms' own dialog does.
         AddHandler Application.ThreadException, Sub(S, E) MsgBox(E.Exception.Message, MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight, "خطا")
-        ' The start runs as the inventory accounting system (InvAcc, mdlInvAcc.ThisSystem).
-        Pub1.SystemID = 3
+        ' The start runs as the inventory accounting system (InvAcc).
+        Pub1.SystemID = mdlInvAcc.ThisSystem
         Dim Login As New frmLogin
         Do
             If Login.ShowDialog() <> DialogResult.OK Then Exit Sub
