@@ -246,12 +246,12 @@ Partial Public Class frmGoodInOut
         tempDocNo.Text = IIf(rs.Rows.Count = 0, "", JMPUB.Tools.NullCheck(rs.Rows(0)(0), ""))
     End Sub
 
-    ''' <summary>Colours yellow each row whose goods code (column 5) is in another row too, the others white.</summary>
+    ''' <summary>Colours yellow each row whose goods code is in another row too, the others white.</summary>
     Private Sub GoodDubl()
         For r As Integer = vsfGoodList.FixedRows To vsfGoodList.Rows - 1
-            Dim g As String = Trim(vsfGoodList.TextMatrix(r, 5)), d As Boolean = False
+            Dim g As String = Trim(vsfGoodList.TextMatrix(r, DlvColIndex.GoodCode)), d As Boolean = False
             For c As Integer = vsfGoodList.FixedRows To vsfGoodList.Rows - 1
-                If g <> "" And c <> r And Trim(vsfGoodList.TextMatrix(c, 5)) = g Then d = True
+                If g <> "" And c <> r And Trim(vsfGoodList.TextMatrix(c, DlvColIndex.GoodCode)) = g Then d = True
             Next
             vsfGoodList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, r, 1, r, vsfGoodList.Cols - 1) = IIf(d, Color.Yellow, Color.White)
         Next
