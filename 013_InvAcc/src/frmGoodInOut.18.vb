@@ -187,14 +187,14 @@ Partial Public Class frmGoodInOut
         End If
 
     End Sub
-    Public Function mgh() As Integer
+    Public Function CountControls() As Integer
         For Each ctrl As Control In Me.Controls
-            mgh += 1
+            CountControls += 1
             For Each c As Control In ctrl.Controls
-                mgh += 1
+                CountControls += 1
             Next
         Next
-        Return mgh
+        Return CountControls
     End Function
     Private Sub frmGoodInOut_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control And e.KeyCode = Keys.P Then

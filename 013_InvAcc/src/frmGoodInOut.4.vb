@@ -15,7 +15,7 @@ Partial Public Class frmGoodInOut
     Public Function outcall(ByRef pCallType As JMPUB.Pub1.CallTypeEnum, ByRef pRDType As Short, ByRef pBakFlag As Short, Optional ByRef pFinancYear As String = "", Optional ByRef pRDNo As Short = 0, Optional ByRef pInvCode As Short = 0, Optional ByRef pViewMode As Boolean = False, Optional ByRef pOwnedForm As Form = Nothing) As Short
 
         varRdType = pRDType
-        mgh()
+        CountControls()
         ViewMode = pViewMode
 
         C_State = Pub1.enmScreenState.ssAdd
