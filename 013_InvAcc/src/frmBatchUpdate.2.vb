@@ -36,7 +36,7 @@ Partial Friend Class frmBatchUpdate
     Private Sub chkStock_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkStock.CheckStateChanged
         Dim fg As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
         Dim I As Short
-        Dim jev As Boolean = False
+        Dim HasBalance As Boolean = False
         On Error Resume Next
         fg = flxBatchList
         ' Zero-balance rows (column 5) are hidden only while the box is checked. Unchecking shows
@@ -46,14 +46,14 @@ Partial Friend Class frmBatchUpdate
                 If .ValueMatrix(I, 5) = 0 Then
                     .RowHidden(I) = VB.IIf(chkStock.CheckState = CheckState.Checked, True, False)
                 Else
-                    jev = True
+                    HasBalance = True
                 End If
             End With
         Next
         ' Totals are always cleared first. They are rebuilt and filters reapplied only if at least
         ' one row has a nonzero balance.
         fg.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Clear)
-        If jev Then
+        If HasBalance Then
             fg.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Sum, -1, 0, 5, "جمع")
             fg.ApplyFilters()
             flxGoodList.ApplyFilters()

@@ -278,19 +278,19 @@ Err_:
         On Error GoTo Err_
 
         Dim LogId As Integer
-        Dim asd As New System.Windows.Forms.SaveFileDialog
+        Dim sfd As New System.Windows.Forms.SaveFileDialog
         Dim path As String = ""
 
         On Error Resume Next
-        asd.Filter = "Excel files (*.xlsx)|*.xlsx"
-        asd.Title = "ذخیره فایل اکسل"
-        asd.DefaultExt = "xlsx"
-        asd.OverwritePrompt = True
-        asd.InitialDirectory = "%userprofile%\My Documents"
-        asd.RestoreDirectory = True
+        sfd.Filter = "Excel files (*.xlsx)|*.xlsx"
+        sfd.Title = "ذخیره فایل اکسل"
+        sfd.DefaultExt = "xlsx"
+        sfd.OverwritePrompt = True
+        sfd.InitialDirectory = "%userprofile%\My Documents"
+        sfd.RestoreDirectory = True
 
-        If asd.ShowDialog = Windows.Forms.DialogResult.OK Then
-            path = asd.FileName
+        If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then
+            path = sfd.FileName
 
             Dim options As New DevExpress.XtraPrinting.XlsxExportOptions()
             With options
@@ -303,7 +303,7 @@ Err_:
 
         End If
 
-        asd.Dispose()
+        sfd.Dispose()
 
         Exit Sub
 

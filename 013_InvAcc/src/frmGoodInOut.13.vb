@@ -18,15 +18,15 @@ Partial Public Class frmGoodInOut
 
     Private Sub nextCol(ByRef tRow As Integer, ByRef tCol As Integer)
         Dim stCol As Short
-        Dim todl As Boolean = False
+        Dim Found As Boolean = False
         stCol = tCol + 1
         ' Requires at least one visible, flagged and unlocked column, otherwise the loop does not
         ' exit. On reaching the last column it wraps to column 1 and moves to the next row, unless
         ' tRow is the last row.
-        Do While Not todl
+        Do While Not Found
             If Not vsfGoodList.ColHidden(stCol) And ColFlags(stCol) And Not collock(stCol) Then
                 vsfGoodList.Col = stCol
-                todl = True
+                Found = True
             Else
                 stCol = stCol + 1
             End If
