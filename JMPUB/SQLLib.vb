@@ -180,7 +180,6 @@ Public Module SQLLib
                 Fs = FieldSet : Fv = FieldValue
                 For Each Name In Names
                     If Name = "" Then Continue For
-                    Name = Name
                     Col = VSList.ColIndex(Name)
                     If Col < 0 Then
                         PushErr(" FieldItem ( " & Name & " ) Not Found ", ErrLevel)
