@@ -121,10 +121,10 @@ Public Module SQLLib
         SqlError = 0 : SqlErrorDesc = "" : errmsg = ""
         Try
             Dim C As IDbCommand = NewCommand(cmd, UseSecondCnn, OwnTrans, pTimeOut)
-            Dim Rs As Integer = C.ExecuteNonQuery()
+            Dim Affected As Integer = C.ExecuteNonQuery()
             C.Dispose()
             ' A command that counts no rows (CREATE/DROP TABLE, SET NOCOUNT) gives -1 from SqlClient: it is no error (callers test "< 0" / "= -1").
-            Return Math.Max(Rs, 0)
+            Return Math.Max(Affected, 0)
         Catch Ex As Exception
             SetError(Ex, cmd, ErrLevel, False)
             errmsg = Ex.Message & If(cmdMsgFlag, vbCr & vbCr & " Command : " & cmd, "")
