@@ -23,7 +23,7 @@ Public Module Tools
 
 #Region "Number formats"
     Private Function Fmt(ByVal Value As Object, ByVal Pattern As String) As String
-        Dim S As String = UnFmt(If(IsNothing(Value) OrElse IsDBNull(Value), "", Value.ToString))
+        Dim S As String = UnFmt(Value)
         If Trim(S) = "" Then Return ""
         Return Val(S).ToString(Pattern, CultureInfo.InvariantCulture)
     End Function
