@@ -202,10 +202,10 @@ Public Class FrmImportRecPayItems
             fgList.ClipSeparators = "|;"
             ExcelGrid.LoadExcel(Name, CType(2, C1.Win.C1FlexGrid.FileFlags))
 
-            Dim RoRBsRs As Integer
+            Dim LastRow As Integer
 
-            RoRBsRs = ExcelGrid.Rows.Count - 1
-            For I = 2 To RoRBsRs
+            LastRow = ExcelGrid.Rows.Count - 1
+            For I = 2 To LastRow
 
                 fgList.AddItem(I.ToString & "|" & JMPUB.Pub1.objYear.Financyear & "|" &
                                CmbAstCode.SelectedValue.ToString & "|" & CmbAstCode.SelectedValue.ToString & "|0|" &
