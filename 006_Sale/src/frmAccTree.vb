@@ -116,14 +116,14 @@ Friend Class frmAccTree
     ''' </summary>
     Private Sub frmAccTree_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Click
 
-        Dim sLoca As Short
-        Dim slocb As String
+        Dim intX As Short
+        Dim strResult As String
         '=========================
-        slocb = ""
-        For sLoca = 0 To TreeView1.Nodes.Count - 1
-            slocb = slocb & (TreeView1.Nodes(sLoca).Index & " Key: ") + TreeView1.Nodes(sLoca).Name + " Text: " + TreeView1.Nodes(sLoca).Text + Chr(10)
-        Next sLoca
-        MsgBox(slocb)
+        strResult = ""
+        For intX = 0 To TreeView1.Nodes.Count - 1
+            strResult = strResult & (TreeView1.Nodes(intX).Index & " Key: ") + TreeView1.Nodes(intX).Name + " Text: " + TreeView1.Nodes(intX).Text + Chr(10)
+        Next intX
+        MsgBox(strResult)
     End Sub
     Private Sub frmAccTree_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         rsA_AccGroup.Dispose()
