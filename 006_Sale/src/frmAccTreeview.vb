@@ -194,10 +194,10 @@ Friend Class frmAccTreeview
         On Error GoTo adoCheck
         Dim trN As SqlClient.SqlTransaction
         Dim RES As Short
-        Dim airRes As Short
+        Dim ErrLevel As Short
         Dim InTrans As Boolean
         Dim stSql As String
-        airRes = 1
+        ErrLevel = 1
         stSql = ""
         If Accnod.Node.GetNodeCount(True) <> 0 Then
             MsgBox("امکان حذف نمي باشد!", MsgBoxStyle.OkOnly)
@@ -221,7 +221,7 @@ Friend Class frmAccTreeview
             ' rollback.
             trN = Pub1.MyCn.BeginTransaction
             InTrans = True
-            If SQLLib.ExecuteX(stSql, False, 200, False, True, airRes + 1, trN) < 0 Then GoTo RollBack
+            If SQLLib.ExecuteX(stSql, False, 200, False, True, ErrLevel + 1, trN) < 0 Then GoTo RollBack
             trN.Commit()
             InTrans = False
         End If
@@ -230,9 +230,9 @@ Friend Class frmAccTreeview
         Exit Sub
 adoCheck:
         ' After the error is logged, execution falls through into RollBack.
-        If Not SQLLib.CheckAdoErr(Err, airRes, False) Then
-            If Not SQLLib.CheckVBErr(airRes) Then
-                SQLLib.PushErr("CmdSave: Unknown Error! ", airRes)
+        If Not SQLLib.CheckAdoErr(Err, ErrLevel, False) Then
+            If Not SQLLib.CheckVBErr(ErrLevel) Then
+                SQLLib.PushErr("CmdSave: Unknown Error! ", ErrLevel)
             End If
         End If
 RollBack:
