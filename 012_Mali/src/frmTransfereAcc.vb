@@ -80,15 +80,15 @@ Friend Class frmTransfereAcc
 	
     Private Sub cmdConnect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdConnect.Click
         Dim l As String
-        Dim ApEx As String
+        Dim strLogin As String
         Dim ps As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         l = Trim(comServers.Text)
-        ApEx = Trim(txtLogin.Text)
+        strLogin = Trim(txtLogin.Text)
         ps = Trim(txtPassword.Text)
         ' Databases are listed only after a successful connect. SN is recorded either way and is
         ' compared in comServers_SelectedIndexChanged.
-        If ConnectToSql(l, ApEx, ps) Then
+        If ConnectToSql(l, strLogin, ps) Then
             ps = Trim(txtLogin.Text)
             FillDB(ps)
         End If
