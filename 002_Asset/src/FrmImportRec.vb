@@ -665,14 +665,14 @@ LocalExit:
             Dim syqkEmpty As Boolean
             Dim bgryEmpty As Boolean
             Dim jldwEmpty As Boolean
-            Dim nxEmpty As Boolean
-            Dim zcjzValue As Boolean
+            Dim slEmpty As Boolean
+            Dim jczlEmpty As Boolean
 
 
-            Dim nonJczlDirect As Boolean
+            Dim zjffEmpty As Boolean
             Dim DjrqEmpty As Boolean
-            Dim NoJczlValue As Boolean
-            Dim djrEmpty As Boolean
+            Dim nxEmpty As Boolean
+            Dim bhEmpty As Boolean
 
 
             ' Only the row holding the cursor is checked. The grid also calls this for other rows;
@@ -681,13 +681,13 @@ LocalExit:
             ' old row, which is why that row passes this test.
             If .Rows.Count > 1 And e.Row > 0 And e.Row = .CursorCell.r1 Then
 
-                djrEmpty = Trim(.Item(e.Row, Colbh)) = ""
+                bhEmpty = Trim(.Item(e.Row, Colbh)) = ""
 
                 Dim ptrn As String = (.Item(e.Row, Colbh)).ToString
                 ' The tag must contain the firstNO value from the first row of As_BaseDefaultNO.
                 ' This runs a query on every call.
                 Dim xadoCheck As DataTable = SQLLib.SelectX("SELECT  firstNO FROM As_BaseDefaultNO", Nothing, "", True, 0, 200, False, False, 3600)
-                If djrEmpty Or Not ptrn.Contains(xadoCheck.Rows(0).Item("firstNO")) Then
+                If bhEmpty Or Not ptrn.Contains(xadoCheck.Rows(0).Item("firstNO")) Then
                     e.ErrorText = "شماره پلاک صحیح وارد گردد"
                     GoTo SetErrorRow
                 End If
@@ -745,29 +745,29 @@ LocalExit:
 
                 ' Fails when the method is empty or "بدون استهلاک". The two inequality tests are
                 ' always true once the equality holds, so any other non-empty method passes.
-                nonJczlDirect = Trim(.Item(e.Row, Colzjff)) = "" Or (.Item(e.Row, Colzjff) = "بدون استهلاک" AndAlso .Item(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso .Item(e.Row, Colzjff) <> "روش استهلاک نزولي")
-                If nonJczlDirect Then
+                zjffEmpty = Trim(.Item(e.Row, Colzjff)) = "" Or (.Item(e.Row, Colzjff) = "بدون استهلاک" AndAlso .Item(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso .Item(e.Row, Colzjff) <> "روش استهلاک نزولي")
+                If zjffEmpty Then
                     e.ErrorText = "روش استهلاک از لیست انتخاب گردد"
                     GoTo SetErrorRow
                 End If
 
                 ' sl must be a non-zero integer.
-                nxEmpty = Trim(.Item(e.Row, Colsl)) = "" Or Not Tools.IsInt(.Item(e.Row, Colsl)) Or .Item(e.Row, Colsl) = 0
-                If nxEmpty Then
+                slEmpty = Trim(.Item(e.Row, Colsl)) = "" Or Not Tools.IsInt(.Item(e.Row, Colsl)) Or .Item(e.Row, Colsl) = 0
+                If slEmpty Then
                     e.ErrorText = "مقدار صحیح وارد گردد"
                     GoTo SetErrorRow
                 End If
 
                 ' jczl must be an integer, and non-zero when the method is "روش نزولي".
-                zcjzValue = Trim(.Item(e.Row, Coljczl)) = "" Or Not Tools.IsInt(.Item(e.Row, Coljczl)) Or (Val(.Item(e.Row, Coljczl)) = 0 AndAlso .Item(e.Row, Colzjff) = "روش استهلاک نزولي")
-                If zcjzValue Then
+                jczlEmpty = Trim(.Item(e.Row, Coljczl)) = "" Or Not Tools.IsInt(.Item(e.Row, Coljczl)) Or (Val(.Item(e.Row, Coljczl)) = 0 AndAlso .Item(e.Row, Colzjff) = "روش استهلاک نزولي")
+                If jczlEmpty Then
                     e.ErrorText = "نرخ استهلاک صحیح وارد گردد"
                     GoTo SetErrorRow
                 End If
 
                 ' nx must be a non-zero integer.
-                NoJczlValue = Trim(.Item(e.Row, Colnx)) = "" Or Not Tools.IsInt(.Item(e.Row, Colnx)) Or Val(.Item(e.Row, Colnx)) = 0
-                If NoJczlValue Then
+                nxEmpty = Trim(.Item(e.Row, Colnx)) = "" Or Not Tools.IsInt(.Item(e.Row, Colnx)) Or Val(.Item(e.Row, Colnx)) = 0
+                If nxEmpty Then
                     e.ErrorText = "عمر مفيد تخميني  صحیح وارد گردد"
                     GoTo SetErrorRow
                 End If
