@@ -1,4 +1,4 @@
-Imports TALRANEX
+Imports JMPUB
 
 Imports System.Linq
 Imports System.Windows.forms
