@@ -151,13 +151,13 @@ ErrorHandler:
         Dim sSQL As String
         Dim Message As String
         Dim DT As DataTable
-        Dim Hourly As String
+        Dim MonthCond As String
         Ins_Doc = False
         On Error GoTo ErrorHandler
-        Hourly = " Yeeaar = " & Yeeaar.Text & " And Moonth = " & Str(Moonth.SelectedIndex + 1)
+        MonthCond = " Yeeaar = " & Yeeaar.Text & " And Moonth = " & Str(Moonth.SelectedIndex + 1)
         ' P_Fish voucher links are cleared before P_Doc_Insert runs within the caller's
         ' transaction.
-        sSQL = " Update P_Advance set DocYear = Null , DocNo = Null Where " & Hourly
+        sSQL = " Update P_Advance set DocYear = Null , DocNo = Null Where " & MonthCond
         SQLLib.ExecuteX(sSQL, False, 200, False, True, 0, OwnTrans)
         If SQLLib.SqlError < 0 Then Err.Raise(SQLLib.SqlError, Description:=" Sql Error in update DocNo to Null  ")
 
