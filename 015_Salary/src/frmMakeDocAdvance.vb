@@ -155,7 +155,7 @@ ErrorHandler:
         Ins_Doc = False
         On Error GoTo ErrorHandler
         MonthCond = " Yeeaar = " & Yeeaar.Text & " And Moonth = " & Str(Moonth.SelectedIndex + 1)
-        ' P_Fish voucher links are cleared before P_Doc_Insert runs within the caller's
+        ' P_Advance voucher links are cleared before P_Doc_Insert runs within the caller's
         ' transaction.
         sSQL = " Update P_Advance set DocYear = Null , DocNo = Null Where " & MonthCond
         SQLLib.ExecuteX(sSQL, False, 200, False, True, 0, OwnTrans)
