@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' Jobs a new user starts on a fresh database (issue 31): detail classes of the kinds the code names, a good recalled, the payroll's refusal list.
+' Jobs a new user starts on a fresh database: detail classes of the kinds the code names, a good recalled, the payroll's refusal list.
 Public Class FreshDbJobsTests
     ' Detail class Code of kind Kind added on "معرفي طبقات تفصیل"; with Acc, its detail account Acc (AccDesc) added from the class's accounts list.
     Friend Shared Sub NewClass(ByVal Code As Integer, ByVal Desc As String, ByVal Kind As Short, Optional ByVal Acc As Integer = 0, Optional ByVal AccDesc As String = "")

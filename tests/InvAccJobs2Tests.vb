@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 013_InvAcc trees, stock reports, dashboards and report types as frmMain's ribbon opens them (issue 13, second round).
+' 013_InvAcc trees, stock reports, dashboards and report types as frmMain's ribbon opens them.
 Public Class InvAccJobs2Tests
     ' Clicks a tree node with a mouse button, where the user clicks it.
     Friend Shared Sub Clicked(ByVal T As TreeView, ByVal N As TreeNode, ByVal B As MouseButtons)

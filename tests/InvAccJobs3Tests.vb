@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 013_InvAcc goods import and the return delivery as frmMain's ribbon opens them (issue 13, third round).
+' 013_InvAcc goods import and the return delivery as frmMain's ribbon opens them.
 Public Class InvAccJobs3Tests
     ' Answers the open-file dialog that Act shows with File.
     Private Shared Function Opening(ByVal Act As Action, ByVal Dlg As FileDialog, ByVal File As String) As List(Of String)

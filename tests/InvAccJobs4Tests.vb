@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 013_InvAcc goods' pictures and receipts priced as they are saved, as frmMain's ribbon opens them (issue 13, fourth round).
+' 013_InvAcc goods' pictures and receipts priced as they are saved, as frmMain's ribbon opens them.
 Public Class InvAccJobs4Tests
     ' Answers the open-file dialog that Act shows with File, as a user types its name and clicks Open.
     Private Shared Function Opening(ByVal Act As Action, ByVal Dlg As FileDialog, ByVal File As String) As List(Of String)

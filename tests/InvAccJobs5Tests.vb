@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 013_InvAcc returns taken from an earlier voucher (issue 13): the return types defined in 014's configuration, then a return delivery and a return receipt entered from frmMain.
+' 013_InvAcc returns taken from an earlier voucher: the return types defined in 014's configuration, then a return delivery and a return receipt entered from frmMain.
 Public Class InvAccJobs5Tests
     ' Types a cell as a user does: starts its editor, writes, ends the edit.
     Private Shared Sub Typed(ByVal G As frmGoodInOut, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)

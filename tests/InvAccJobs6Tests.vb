@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' Issue 32: 012's second voucher after a save and trial balance defaults, 013's receipt dated outside the year, stocktaking count typed, category rows saved.
+' 012's second voucher after a save and trial balance defaults, 013's receipt dated outside the year, stocktaking count typed, category rows saved.
 Public Class InvAccJobs6Tests
     ' A voucher of two lines (11101 debtor, 61101 creditor, detail 1001) started from the number box with Enter and saved; returns its number.
     Private Shared Function VoucherSaved(ByVal D As Mali.frmAccDocuments, ByVal Desc As String) As Integer
@@ -115,7 +115,7 @@ Public Class InvAccJobs6Tests
     End Sub
 
     ' Category 71, next to the first category in the list of "معرفي كالا", picked with the Down key (the screen's key preview moves on to the next box, then the list
-    ' takes the key) before a click into the name box: the good is saved in category 71 (issue 44).
+    ' takes the key) before a click into the name box: the good is saved in category 71.
     <Fact>
     Public Sub GoodIsSavedInTheCategoryPickedWithTheDownKey()
         CategorySaved("71", Sub(C) Return)

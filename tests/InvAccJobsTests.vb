@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 013_InvAcc master data, orders and tools as frmMain's ribbon opens them (issue 13).
+' 013_InvAcc master data, orders and tools as frmMain's ribbon opens them.
 Public Class InvAccJobsTests
     Private Shared Function Box(Of T As Control)(ByVal F As Form, ByVal Name As String) As T
         Return CType(F.Controls.Find(Name, True).Single, T)

@@ -2,7 +2,7 @@ Imports JMPUB
 Imports Xunit
 Imports Tests.SalaryJobsTests
 
-' 004_Personel's jobs from the ribbon's "پرسنلي" tab, this round (see SalaryJobsTests: codes 9954-9957).
+' More of 004_Personel's jobs from the ribbon's "پرسنلي" tab (see SalaryJobsTests: codes 9954-9957).
 Public Class PersonelJobs3Tests
     Public Sub New()
         Ui.Run(Sub() TestDb.LoggedIn())

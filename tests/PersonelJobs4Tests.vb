@@ -2,7 +2,7 @@ Imports JMPUB
 Imports Xunit
 Imports Tests.SalaryJobsTests
 
-' 015_Salary's personnel file from the ribbon's "حقوق و دستمزد" tab, this round (staff codes 9961-9962).
+' 015_Salary's personnel file from the ribbon's "حقوق و دستمزد" tab (staff codes 9961-9962).
 Public Class PersonelJobs4Tests
     Public Sub New()
         Ui.Run(Sub() TestDb.LoggedIn())

@@ -2,7 +2,7 @@ Imports JMPUB
 Imports Xunit
 Imports Tests.SalaryJobsTests
 
-' 015_Salary's jobs from the ribbon's "حقوق و دستمزد" tab, this round (see SalaryJobsTests: staff codes 9951-9952, payroll year 1405).
+' More of 015_Salary's jobs from the ribbon's "حقوق و دستمزد" tab (see SalaryJobsTests: staff codes 9951-9952, payroll year 1405).
 Public Class SalaryJobs4Tests
     Public Sub New()
         Ui.Run(Sub() TestDb.LoggedIn())

@@ -2,7 +2,7 @@ Imports JMPUB
 Imports Xunit
 Imports Tests.SalaryJobsTests
 
-' 015_Salary's jobs from the ribbon's "حقوق و دستمزد" tab, this round (see SalaryJobsTests: staff codes 9951-9952, payroll month 1405/1).
+' More of 015_Salary's jobs from the ribbon's "حقوق و دستمزد" tab (see SalaryJobsTests: staff codes 9951-9952, payroll month 1405/1).
 Public Class SalaryJobs5Tests
     Public Sub New()
         Ui.Run(Sub() TestDb.LoggedIn())

@@ -5,7 +5,7 @@ Imports ZenriRia
 Imports ZenriRia.DistributionSystem.Sales
 Imports J = Tests.ZenriRiaJobsTests
 
-' 011 on a fresh database with its rows entered on the screens (issue 38): the visitor, the quantity of a good without a second unit, the order to its return, 005's sales-manager window.
+' 011 on a fresh database with its rows entered on the screens: the visitor, the quantity of a good without a second unit, the order to its return, 005's sales-manager window.
 Public Class ZenriRiaJobs5Tests
     ' Category 11 (class "كالا و محصول") on "معرفي طبقه"; goods Z9401, Z9402 in it on "معرفي كالا", no second unit, their batch box ticked (011's goods lookups
     ' list only such), in goods group 9431 (made in the good's group tree); Z9401's GTIN and IRC in its sixth and seventh texts. Entered unless Z9401 is there.
