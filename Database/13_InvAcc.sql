@@ -268,7 +268,7 @@ RETURN (
     GROUP BY H.InvCode, D.GoodCode
 )
 GO
--- 013 master data (issue 13)
+-- 013 master data
 -- Goods categories with their inventory account (frmCatAcc: the account code is edited in column 2, its description shows in column 3).
 CREATE VIEW INA_vwGoodCat
 AS
@@ -661,7 +661,7 @@ UPDATE GoodRDBase SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
 UPDATE I_InvVerify SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
 UPDATE FactItem1 SET GoodCode = @NewGoodCode WHERE GoodCode = @OldGoodCode
 GO
--- 013 standard rates (issue 14)
+-- 013 standard rates
 -- A good's standard rate per year (frmStandardFee): the shares entered (MatShare, WageShare, OverShare), the shares in force
 -- (Std..., set when the change is applied: frmUpdateStandardFee mode 1) and those in force before the last change (Pre..., mode 3 undo).
 CREATE TABLE INA_StandardFee (
