@@ -93,7 +93,7 @@ Public Class InvAccCostingTests
                                                                                                       T.cmdSave.PerformClick()
                                                                                                   End Sub))
             End If
-            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = CStr(Total)), 0)
+            D.fgAccTotal.Select(Enumerable.Range(1, D.fgAccTotal.Rows - 1).Single(Function(I) D.fgAccTotal.get_TextMatrix(I, 0) = CStr(Total)), 0)
             Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
                                                                                                  A.txtAstAccCode.Text = CStr(Code) : A.txtAstAccDesc.Text = Desc
                                                                                                  A.cmdSave.PerformClick()

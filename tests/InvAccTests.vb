@@ -41,8 +41,8 @@ Public Class InvAccTests
                     F.dcmFinancYear.SelectedValue = "1404"
                     F.cmdOk.PerformClick()
                     Assert.Equal("1404", Pub1.objYear.Financyear)
-                    Assert.Equal(19725, CInt(Pub1.objYear.StartDate))
-                    Assert.Equal(20089, CInt(Pub1.objYear.EndDate))
+                    Assert.Equal(19725, Pub1.objYear.StartDate)
+                    Assert.Equal(20089, Pub1.objYear.EndDate)
                 End Using
             Finally
                 Pub1.objYear.FinancYearLoad("1405")

@@ -52,7 +52,7 @@ Public Class InvSaleJobs2Tests
                              Sub(F)
                                  Dim Grp = C(F, "ChkComboInv")
                                  Dim Items = CType(Grp.Properties.Items, IEnumerable).Cast(Of DevExpress.XtraEditors.Controls.CheckedListBoxItem).ToList
-                                 Dim Mine = Items.Single(Function(I) CStr(I.Description) = "مشتريان شمال")
+                                 Dim Mine = Items.Single(Function(I) I.Description = "مشتريان شمال")
                                  Grp.EditValue = CStr(Mine.Value)
                                  C(F, "TxtSaleFdate").Text = Pub1.curDate : C(F, "TxtSaleTdate").Text = Pub1.curDate
                                  C(F, "txtTakhir").Text = "" : C(F, "txtTjil").Text = "1"
@@ -132,7 +132,7 @@ Public Class InvSaleJobs2Tests
                                  Assert.Equal("2027/09/22", C(F, "mseExpireDate").Text)
                              End Sub)
         Ui.Run(Sub() Assert.Equal({"1405 سري بهار U-9181 " & DateConvert.DtoN("1406/06/31") & " 1406/06/31 2027/09/22"},
-                                  CType(SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181"), DataTable).Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
+                                  SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181").Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
     End Sub
     ' Save-as of a warehouse receipt (013 frmGoodInOut's save-as opens 005 frmGoodInOutSaveAs): a number already taken is refused;
     ' the type and the new number chosen in the dialog are handed to the receipt on screen.

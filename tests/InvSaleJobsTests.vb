@@ -651,7 +651,7 @@ Public Class InvSaleJobsTests
                                  Dim D = CType(F, Sale.frmAccDefinition)
                                  Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
                                  Assert.Equal("دارايي هاي جاري 11", D.cmdSubGroup(0).Text & " " & D.cmdSubGroup(0).Tag)
-                                 Dim Totals = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).Select(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0))).ToList
+                                 Dim Totals = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).Select(Function(I) D.fgAccTotal.get_TextMatrix(I, 0)).ToList
                                  Assert.Contains("111", Totals())
                                  Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
                                                                                                                        T.txtTotalAccCode.Text = "1190" : T.txtTotalAccDesc.Text = "پيش پرداختها"

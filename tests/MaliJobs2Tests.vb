@@ -240,7 +240,7 @@ Public Class MaliJobs2Tests
                 Assert.Equal({"998101"}, Enumerable.Range(1, S.fgList.Rows - 1).Select(Function(R) S.fgList.TextMatrix(R, 1)).ToArray())
                 S.fgList.Row = 1
                 S.cmdOK.PerformClick()
-                Assert.Equal({"998101", "پيراهن قرمز بزرگ"}, {CStr(InvAcc.Dsc_Srch.fvpCode), CStr(InvAcc.Dsc_Srch.fvpDesc)})
+                Assert.Equal({"998101", "پيراهن قرمز بزرگ"}, {InvAcc.Dsc_Srch.fvpCode, InvAcc.Dsc_Srch.fvpDesc})
             End Sub)
         Finally
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodCompInfo Where GoodCode Like N'99810_' Delete From Good Where GoodCode Like N'99810_' Delete From GoodCategory Where CatCode = 9981" & If(Features = 0, " Delete From GoodCatFeature", "")))

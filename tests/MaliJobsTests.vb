@@ -558,7 +558,7 @@ Public Class MaliJobsTests
                 Assert.Contains(1001, S.AdcHelpSource.Cast(Of DataRowView).Select(Function(R) CInt(R("DetailAccCode"))))
                 S.AdcHelpSource.Position = S.AdcHelpSource.Find("DetailAccCode", 1001)
                 S.cmdOk.PerformClick()
-                Assert.Equal({"1001", "انبار مركزي"}, {CStr(InvAcc.Dsc_Srch.fvpCode), CStr(InvAcc.Dsc_Srch.fvpDesc)})
+                Assert.Equal({"1001", "انبار مركزي"}, {InvAcc.Dsc_Srch.fvpCode, InvAcc.Dsc_Srch.fvpDesc})
             Finally
                 S.Close()
             End Try

@@ -23,7 +23,7 @@ Public Class SalaryJobs4Tests
         Assert.Equal({"حوزه شمال 32101 1"}, Lines("Select BranchDesc, astacccode, taxtype From P_TaxBranch Where BranchCode = 9972"))
         OnScreen("حقوق و دستمزد", "حوزه هاي مالياتي", Sub(F)
                                                         Dim G = CType(Box(F, "BranchGrid"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
-                                                        G.Row = Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Single(Function(I) CStr(G.get_TextMatrix(I, 2)) = "9972")
+                                                        G.Row = Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Single(Function(I) G.get_TextMatrix(I, 2) = "9972")
                                                         Dialogs.Answering(Of Form)(Sub() Click(F, "cmdMod"), Sub(D)
                                                                                                                 Box(D, "BranchDesc").Text = "حوزه شمال غرب"
                                                                                                                 Click(D, "cmdOk")

@@ -790,7 +790,7 @@ Public Class SalaryJobsTests
         Assert.Equal({"شعبه شمال 31201"}, Lines("Select BranchDesc, astacccode From P_InsurBranch Where BranchCode = 9971"))
         OnScreen("حقوق و دستمزد", "شعب بيمه", Sub(F)
                                                 Dim G = CType(Box(F, "BranchGrid"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
-                                                G.Row = Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Single(Function(I) CStr(G.get_TextMatrix(I, 2)) = "9971")
+                                                G.Row = Enumerable.Range(G.FixedRows, G.Rows - G.FixedRows).Single(Function(I) G.get_TextMatrix(I, 2) = "9971")
                                                 Click(F, "cmdDel")
                                             End Sub, True)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_InsurBranch Where BranchCode = 9971")))

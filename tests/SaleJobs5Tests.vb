@@ -54,7 +54,7 @@ Public Class SaleJobs5Tests
                                                                                                                        T.txtTotalAccCode.Text = "1185" : T.txtTotalAccDesc.Text = "پيش پرداخت ماليات"
                                                                                                                        T.cmdSave.PerformClick()
                                                                                                                    End Sub))
-                                 Dim TotalRow = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).FirstOrDefault(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0)) = "1185")
+                                 Dim TotalRow = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).FirstOrDefault(Function(I) D.fgAccTotal.get_TextMatrix(I, 0) = "1185")
                                  D.fgAccTotal.Select(TotalRow(), 0)
                                  Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
                                                                                                                      A.txtAstAccCode.Text = "118501" : A.txtAstAccDesc.Text = "ماليات تكليفي"
@@ -114,7 +114,7 @@ Public Class SaleJobs5Tests
                End Sub)
         InvSaleJobsTests.CompanySets("985 مجموعه مركز")
         InvSaleJobsTests.CompanyPersons(Nothing, "9853 رحيمي خريدار", "9854 نادري انباردار")
-        Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).Where(Function(X) X <> "").ToArray
+        Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.TextMatrix(I, 1)).Where(Function(X) X <> "").ToArray
         ' both join the set, typed by code into its list
         MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
                              Sub(F)
@@ -149,7 +149,7 @@ Public Class SaleJobs5Tests
         MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
                              Sub(F)
                                  Dim P = CType(F, Sale.frmSetIntroduction), G = P.vsfCompanySets
-                                 Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.TextMatrix(I, 1))).ToList
+                                 Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.TextMatrix(I, 1)).ToList
                                  G.Select(Listed().IndexOf("986") + 1, 1)
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
                                  Assert.DoesNotContain("986", Listed())
