@@ -22,7 +22,7 @@ Public Class InvAccJobs3Tests
         SQLLib.ExecuteX("Delete From GoodImport")
         SQLLib.ExecuteX("Insert Into GoodImport (RowNo, C1, C2, C3, C4, C5) Values (0, N'GoodCode', N'GoodName', N'CountUnit', N'Spec1', N'CatCode')")
         SQLLib.ExecuteX("Insert Into GoodImport (RowNo, C1, C2, C3, C4, C5) Values (1, N'كد كالا', N'شرح كالا', N'واحد', N'رنگ', N'طبقه')")
-        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "i13-goods.xlsx")
+        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "InvAccJobs3-goods.xlsx")
         Ui.Run(Sub()
                    Dim X As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic With {.FixedRows = 0, .FixedCols = 0, .Rows = 3, .Cols = 5}
                    Dim Cells = {({"كد كالا", "شرح كالا", "واحد", "رنگ", "طبقه"}), ({"9351", "لوله 2", "متر", "سفيد", "1"}), ({"9352", "زانويي 2", "عدد", "مشكي", "1"})}

@@ -23,7 +23,7 @@ Public Class InvAccJobs4Tests
     ' and the good picked; a good without a picture (and with the empty prices and flags of a good not saved by this screen) shows none.
     <Fact>
     Public Sub GoodPictureLoadedFromAFileIsShownAgainWhenTheGoodIsPicked()
-        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "i13-good.JPG")
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "InvAccJobs4-good.JPG")
         Using B As New Bitmap(60, 30)
             B.Save(Pic, Imaging.ImageFormat.Jpeg)
         End Using

@@ -142,7 +142,7 @@ Public Class InvSaleJobs3Tests
     ' in R_RPPhoto and shown again when the screen reopens; scanning stops at the TWAIN source manager (twain_32.dll, a Windows DLL).
     <Fact>
     Public Sub ReceiptPictureLoadedFromAFileIsStoredAndScanningFindsNoSourceManager()
-        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "i17-receipt.png")
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3-receipt.png")
         Using B As New Bitmap(40, 20)
             B.SetPixel(3, 4, Color.Red)
             B.Save(Pic, Imaging.ImageFormat.Png)

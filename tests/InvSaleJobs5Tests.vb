@@ -100,7 +100,7 @@ Public Class InvSaleJobs5Tests
     <Fact>
     Public Sub GoodsListLoadedFromASheetAddsTheGoodNotYetDefined()
         Dim Gid = Clothes()
-        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "i17-goods.xlsx")
+        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs5-goods.xlsx")
         Ui.Run(Sub()
                    SQLLib.ExecuteX("Delete From GoodImport" &
                                    " Insert Into GoodImport (RowNo, C1, C2, C3, C4, C5, C6, C7, C8) Values (0, N'GoodCode', N'GoodName', N'CountUnit', N'UnitsRatio', N'CatCode', N'Spec9', N'Spec10', N'OtherT3')" &
@@ -170,7 +170,7 @@ Public Class InvSaleJobs5Tests
         Dim Gid = Clothes()
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From G_GoodBatch Where GoodCode = N'QZM1A6380120260001'"))
         ' the good's picture loaded from a file on "معرفي كالا", the good picked in its category's list
-        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "i17-good.JPG")
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs5-good.JPG")
         Using B As New Bitmap(60, 30)
             B.Save(Pic, Imaging.ImageFormat.Jpeg)
         End Using

@@ -215,7 +215,7 @@ Public Class RPJobs2Tests
         SQLLib.ExecuteX("Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9703, N'0123456789', N'123456')")
         RPJobsTests.Seeded()
         RPJobsTests.ChequeReceived("970301", 2500000, "بانك ملي", "9988", "1405/01/11", "1405/10/15")
-        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i19-clear.dat")
+        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "RPJobs2-clear.dat")
         IO.File.Delete(Path)
         FromRibbon("ساخت دیسک کلر", Sub(F)
             Dim Duty = CType(Members.Field(F, "cmbDutyBank"), DevExpress.XtraEditors.ComboBoxEdit)

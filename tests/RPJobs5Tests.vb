@@ -15,7 +15,7 @@ Public Class RPJobs5Tests
         RPJobsTests.ChequeReceived("950104", 500000, "بانك ملي", "9911", "1405/01/20")
         ' SQL: the bank's account and branch code (R_BankAccount), which no screen of the suite writes.
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From R_BankAccount Where DetailAccCode = 9412 Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9412, N'654321', N'123456')"))
-        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "i19-cleardisk")
+        Dim Dir = IO.Path.Combine(IO.Path.GetTempPath(), "RPJobs5-cleardisk")
         IO.Directory.CreateDirectory(Dir)
         Dim Path = IO.Path.Combine(Dir, "Cftb.dat")
         IO.File.Delete(Path)

@@ -278,7 +278,7 @@ Public Class ZenriRiaJobs3Tests
     <Fact>
     Public Sub ClearingDiskWritesTheTickedChequesLine()
         InvoicedAndPartPaid()
-        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "i23-Cftb.dat")
+        Dim Path = IO.Path.Combine(IO.Path.GetTempPath(), "ZenriRiaJobs3-Cftb.dat")
         IO.File.Delete(Path)
         ZenriRiaJobs5Tests.Account(26, 9412, "شركت پخش")
         Ui.Run(Sub() SQLLib.ExecuteX("Insert Into R_BankAccount (DetailAccCode, AccountNo, BranchCode) Values (9412, N'654321', N'123456')"))
