@@ -676,8 +676,7 @@ Public Class InvSaleJobsTests
         GoodInOutTests.Entered("رسيد انبار", "", "1002", "3")
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   Dim Y = Pub1.objYear.Financyear
-                   SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
+                   SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Pub1.objYear.Financyear & "', 1")
                    ' 7 more kept than the lines give: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
                    InOut = CDbl(TestDb.Scalar("Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'" & Pub1.objYear.Financyear & "' And H.InvCode = 1 And D.GoodCode = N'1002'"))
