@@ -651,7 +651,7 @@ Public Class InvSaleJobsTests
                                  Dim D = CType(F, Sale.frmAccDefinition)
                                  Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty) ' its first activation (Xvfb without a window manager activates none)
                                  Assert.Equal("دارايي هاي جاري 11", D.cmdSubGroup(0).Text & " " & D.cmdSubGroup(0).Tag)
-                                 Dim Totals = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).Select(Function(I) CStr(D.fgAccTotal.get_TextMatrix(I, 0))).ToList
+                                 Dim Totals = Function() Enumerable.Range(1, D.fgAccTotal.Rows - 1).Select(Function(I) D.fgAccTotal.get_TextMatrix(I, 0)).ToList
                                  Assert.Contains("111", Totals())
                                  Assert.Empty(Dialogs.Answering(Of Sale.frmModTotalAcc)(Sub() D._cmdAdd_2.PerformClick(), Sub(T)
                                                                                                                        T.txtTotalAccCode.Text = "1190" : T.txtTotalAccDesc.Text = "پيش پرداختها"
@@ -679,8 +679,7 @@ Public Class InvSaleJobsTests
         GoodInOutTests.Entered("رسيد انبار", "", "1002", "3")
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   Dim Y = Pub1.objYear.Financyear
-                   SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Y & "', 1")
+                   SQLLib.ExecuteX("imu_spUpdateGoodStock N'" & Pub1.objYear.Financyear & "', 1")
                    ' 7 more kept than the lines give: a state no screen makes
                    SQLLib.ExecuteX("Update GoodStock Set Stock = Stock + 7 Where FinancYear = N'" & Pub1.objYear.Financyear & "' And InvCode = 1 And GoodCode = N'1002'")
                    InOut = CDbl(TestDb.Scalar("Select IsNull(Sum(Case When H.RDType = 1 Then D.Amount Else -D.Amount End), 0) From GoodRecDlv D Join GoodRecDlvH H On H.idRD = D.idRD Where H.FinancYear = N'" & Pub1.objYear.Financyear & "' And H.InvCode = 1 And D.GoodCode = N'1002'"))
