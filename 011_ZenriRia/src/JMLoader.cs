@@ -283,7 +283,7 @@ public class JMLoader
 
 		// This is the exe folder, made by removing the exe file name from the path; it only works
 		// when the file is named ZenriRia.exe.
-		string getloff = Assembly.GetEntryAssembly().Location.Replace(@"\ZenriRia.exe", "") + @"\Config.mdb";
+		string configPath = Assembly.GetEntryAssembly().Location.Replace(@"\ZenriRia.exe", "") + @"\Config.mdb";
 		string parentPath = Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), @"..\");
 		string ddddd= Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), @"\Config.mdb");
 		DirectoryInfo dirDrop = new DirectoryInfo(parentPath);
@@ -295,14 +295,14 @@ public class JMLoader
 		if (fileExists.Length == 0)
 		{
 
-			SqlConDB(getloff, ref ODBCName, ref ServerName, ref DatabaseName, ref RepPath, ref SyncSN, ref SyncDBName, ref SMSCenter, ref ErrMsg);
+			SqlConDB(configPath, ref ODBCName, ref ServerName, ref DatabaseName, ref RepPath, ref SyncSN, ref SyncDBName, ref SMSCenter, ref ErrMsg);
 
         }
         else
         {
             if (System.IO.File.Exists(Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), "Config.mdb")))
             {
-                SqlConDB(getloff, ref ODBCName, ref ServerName, ref DatabaseName, ref RepPath, ref SyncSN, ref SyncDBName, ref SMSCenter, ref ErrMsg);
+                SqlConDB(configPath, ref ODBCName, ref ServerName, ref DatabaseName, ref RepPath, ref SyncSN, ref SyncDBName, ref SMSCenter, ref ErrMsg);
 			}
 			else
 			{
