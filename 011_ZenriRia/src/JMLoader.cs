@@ -285,7 +285,6 @@ public class JMLoader
 		// when the file is named ZenriRia.exe.
 		string configPath = Assembly.GetEntryAssembly().Location.Replace(@"\ZenriRia.exe", "") + @"\Config.mdb";
 		string parentPath = Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), @"..\");
-		string ddddd= Path.Combine(Path.GetDirectoryName(Assembly.GetEntryAssembly().Location), @"\Config.mdb");
 		DirectoryInfo dirDrop = new DirectoryInfo(parentPath);
 		FileInfo[] fileExists = dirDrop.GetFiles("Config.mdb");
 
