@@ -1190,7 +1190,7 @@ class Engine
         if ((first.Is("CREATE") || first.Is("ALTER") || first.Is("DROP")) && (t[a + 1].Is("LOGIN") || t[a + 1].Is("USER") || t[a + 1].Is("ROLE") || t[a + 1].Is("SCHEMA"))) return;
         if (first.Is("CREATE") && (t[a + 1].Is("TABLE")))
         {
-            var name = Translator.NameText(t[a + 2]); var nm = t[a + 2].Last;
+            var nm = t[a + 2].Last;
             bool temp = nm.StartsWith("#");
             Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b, out _)}");
             ColumnTriggers(nm, temp);

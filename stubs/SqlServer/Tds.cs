@@ -340,7 +340,6 @@ class TdsSession
 
     bool Login(byte[] d, TdsWriter w)
     {
-        var r = new TdsReader(d);
         uint ver = BitConverter.ToUInt32(d, 4);
         tdsVersion = (ver >> 24) >= 0x74 ? 0x74000004 : ((ver & 0xFF) << 24) | ((ver >> 8 & 0xFF) << 16) | ((ver >> 16 & 0xFF) << 8) | (ver >> 24);
         if (ver == 0x74000004 || ver == 0x730B0003 || ver == 0x730A0003 || ver == 0x72090002 || ver == 0x71000001 || ver == 0x70000000)
