@@ -592,7 +592,7 @@ class Engine
     {
         string tq = Translator.Quote(trgTable);
         var cols = new List<string>();
-        using (var c = cn.CreateCommand()) { c.CommandText = $"SELECT name FROM pragma_table_info(@t)"; c.Parameters.AddWithValue("@t", trgTable); using var r = c.ExecuteReader(); while (r.Read()) cols.Add(Translator.Quote(r.GetString(0))); }
+        using (var c = cn.CreateCommand()) { c.CommandText = "SELECT name FROM pragma_table_info(@t)"; c.Parameters.AddWithValue("@t", trgTable); using var r = c.ExecuteReader(); while (r.Read()) cols.Add(Translator.Quote(r.GetString(0))); }
         string ev = s.Kind.ToUpperInvariant();
         var keepUpd = updatedCols;
         updatedCols = ev == "UPDATE" ? SplitCommas(s.T, TopLevel(s.T, s.A, s.B, "SET") + 1, TopLevel(s.T, s.A, s.B, "FROM") is int f && f > 0 ? f : TopLevel(s.T, s.A, s.B, "WHERE") is int w && w > 0 ? w : s.B).Select(p => s.T[p.a].Last).ToHashSet(StringComparer.OrdinalIgnoreCase) : null;
@@ -1510,7 +1510,7 @@ class Engine
         F("tsql_objectproperty", a => a[0] == null ? null : Scalar("SELECT xtype FROM sysobjects WHERE id = @i", ("@i", a[0])) is string x ? (Conv.ToStr(a[1]).ToLowerInvariant() switch { "isusertable" or "istable" => x == "U", "isview" => x == "V", "isprocedure" => x == "P", "isscalarfunction" => x == "FN", "istablefunction" => x is "IF" or "TF", _ => false } ? 1L : 0L) : null, false);
         F("tsql_object_id", a => S(a[0], s => ObjectId(s)), false);
         F("tsql_ident_current", a => S(a[0], s => Scalar("SELECT seq FROM sqlite_sequence WHERE name = @n", ("@n", s.Split('.')[^1].Trim('[', ']')))), false);
-        F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar($"SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);
+        F("tsql_col_length", a => a[0] == null || a[1] == null ? null : Scalar("SELECT 1 FROM pragma_table_info(@t) WHERE name = @c COLLATE NOCASE", ("@t", Conv.ToStr(a[0]).Split('.')[^1].Trim('[', ']')), ("@c", Conv.ToStr(a[1]))) == null ? null : 4L, false);
         F("tsql_updated", a => updatedCols == null || updatedCols.Contains(Conv.ToStr(a[0]) ?? "") ? 1L : 0L, false);
         F("tsql_udf", a => CallFunction((string)a[0], a.Skip(1).ToArray()), false);
         F("tsql_dateadd", a => a[2] == null || a[1] == null ? null : Conv.DateStr(DateAdd((string)a[0], Conv.ToDouble(a[1]), Conv.ToDate(a[2]))));
@@ -1544,9 +1544,9 @@ class Engine
     {
         "year" => (long)(b.Year - a.Year), "quarter" => (long)((b.Year - a.Year) * 4 + (b.Month - 1) / 3 - (a.Month - 1) / 3), "month" => (long)((b.Year - a.Year) * 12 + b.Month - a.Month),
         "week" => (long)Math.Floor((b.Date.AddDays(-(int)b.DayOfWeek) - a.Date.AddDays(-(int)a.DayOfWeek)).TotalDays / 7),
-        "hour" => (long)(Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour,
-        "minute" => (long)(Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute,
-        "second" => (long)(Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond,
+        "hour" => (Trunc(b, TimeSpan.TicksPerHour) - Trunc(a, TimeSpan.TicksPerHour)) / TimeSpan.TicksPerHour,
+        "minute" => (Trunc(b, TimeSpan.TicksPerMinute) - Trunc(a, TimeSpan.TicksPerMinute)) / TimeSpan.TicksPerMinute,
+        "second" => (Trunc(b, TimeSpan.TicksPerSecond) - Trunc(a, TimeSpan.TicksPerSecond)) / TimeSpan.TicksPerSecond,
         "millisecond" => (long)(b - a).TotalMilliseconds,
         _ => (long)(b.Date - a.Date).TotalDays
     };

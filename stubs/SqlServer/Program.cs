@@ -138,7 +138,7 @@ static class Conv
     public static DateTime ToDate(object v)
     {
         if (TryDate(v, out var d)) return d;
-        throw new SqlError(241, $"Conversion failed when converting date and/or time from character string.");
+        throw new SqlError(241, "Conversion failed when converting date and/or time from character string.");
     }
     public static bool LooksDate(string s) => s.Length >= 19 && s.Length <= 23 && s[4] == '-' && s[7] == '-' && s[10] == ' ' && s[13] == ':' && TryDate(s, out _);
 
