@@ -392,7 +392,7 @@ class Engine
             var args = ps.Select(p => (p.Name, p.Value, p.Output)).ToList();
             var outVals = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             frame = f; output = o;
-            status = CallProc(name, args.Select(a => (a.Name, a.Value, a.Output)).ToList(), outVals, o, tvps);
+            status = CallProc(name, args, outVals, o, tvps);
             return outVals.ToDictionary(k => k.Key.ToLowerInvariant(), k => k.Value);
         }
         catch (Exception e) when (e is not CancelledException) { if (e is not SqlError) Console.Error.WriteLine(e); o.Error(e); status = null; return null; }
@@ -416,8 +416,7 @@ class Engine
         for (int i = 0; i < ts.Count; i++)
             if (ts[i].K == K.Var && i + 1 < ts.Count && ts[i + 1].K == K.Word)
             {
-                string ty = ts[i + 1].V;
-                f.Types[ts[i].V] = ty; names.Add(ts[i].V);
+                f.Types[ts[i].V] = ts[i + 1].V; names.Add(ts[i].V);
                 if (!f.Vars.ContainsKey(ts[i].V)) f.Vars[ts[i].V] = null;
             }
         return names;
@@ -807,8 +806,7 @@ class Engine
         if (a + 1 < b && t[a].K == K.Var && t[a + 1].IsOp("=")) { retVar = t[a].V; a += 2; }
         if (t[a].IsOp("("))
         {
-            var sql = Conv.ToStr(Eval(t, a, b));
-            RunDynamic(sql, o); return;
+            RunDynamic(Conv.ToStr(Eval(t, a, b)), o); return;
         }
         string name = t[a].K == K.Var ? Conv.ToStr(Eval(t, a, a + 1)) : t[a].Last;
         if (t[a].K == K.Var) name = StripName(name);
@@ -825,7 +823,7 @@ class Engine
             object val = t[ex].Is("DEFAULT") && ex + 1 == y ? Default : Eval(t, ex, y);
             string key = pn != "" ? pn : "#" + pos;
             if (isOut && t[ex].K == K.Var) outVars[key] = t[ex].V;
-            args.Add((pn == "" ? "" : pn, val, isOut)); pos++;
+            args.Add((pn, val, isOut)); pos++;
         }
         if (name.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase))
         {

@@ -114,8 +114,7 @@ class TdsWriter
             case CT.NVarChar:
                 {
                     if (nul) { if (c.Max) U64(ulong.MaxValue); else U16(0xFFFF); break; }
-                    var b = Encoding.Unicode.GetBytes(Conv.ToStr(v));
-                    Plp(c.Max, b); break;
+                    Plp(c.Max, Encoding.Unicode.GetBytes(Conv.ToStr(v))); break;
                 }
             case CT.VarBinary:
                 {
