@@ -108,8 +108,7 @@ namespace C1.Win.C1FlexGrid
             if (view == null) { if (columns) { rows.Count = rows.Fixed; } Changed(); return; }
             if (columns && AutoGenerateColumns)
             {
-                var fixedCols = cols.list.Take(cols.Fixed).ToList();
-                var list = new List<Column>(fixedCols);
+                var list = cols.list.Take(cols.Fixed).ToList();
                 foreach (DataColumn dc in view.Table.Columns) list.Add(new Column { name = dc.ColumnName, DataType = dc.DataType, caption = dc.Caption });
                 cols.Reset(list);
             }

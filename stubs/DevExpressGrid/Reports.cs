@@ -24,8 +24,7 @@ namespace DevExpress.XtraPrinting
             if (ds is DataSet set && string.IsNullOrEmpty(member)) ds = set.Tables.Count > 0 ? set.Tables[0] : null;
             var list = ds == null ? null : ListBindingHelper.GetList(ds, member ?? "") as IEnumerable;
             if (list == null) return (new string[0], new List<object[]>());
-            var props = ListBindingHelper.GetListItemProperties(list);
-            var ps = props.Cast<PropertyDescriptor>().ToList();
+            var ps = ListBindingHelper.GetListItemProperties(list).Cast<PropertyDescriptor>().ToList();
             var rows = new List<object[]>();
             if (list != null) foreach (var item in list) rows.Add(ps.Select(p => { try { return p.GetValue(item); } catch (Exception) { return null; } }).ToArray());
             return (ps.Select(p => p.DisplayName).ToArray(), rows);
