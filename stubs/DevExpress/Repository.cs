@@ -192,8 +192,7 @@ namespace DevExpress.XtraEditors.Repository
         public void PopulateColumns()
         {
             Columns.BeginUpdate(); Columns.Clear();
-            var props = ListBindingHelper.GetListItemProperties(DataSource);
-            foreach (PropertyDescriptor p in props) Columns.Add(new LookUpColumnInfo(p.Name, p.Name));
+            foreach (PropertyDescriptor p in ListBindingHelper.GetListItemProperties(DataSource)) Columns.Add(new LookUpColumnInfo(p.Name, p.Name));
             Columns.EndUpdate();
         }
         protected internal override BaseEdit CreateEditor() => new LookUpEdit();

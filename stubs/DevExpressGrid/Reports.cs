@@ -124,7 +124,6 @@ namespace DevExpress.XtraPivotGrid
         (string[] cols, List<object[]> rows) Compute()
         {
             var (names, rows) = Rows.Read(dataSource, DataMember);
-            var (_, raw) = Rows.Read(dataSource, DataMember);
             int Idx(PivotGridField f) => Array.IndexOf(names, f.FieldName);
             var keys = Fields.Where(f => f.Visible && (f.Area == PivotArea.RowArea || f.Area == PivotArea.ColumnArea) && Idx(f) >= 0).OrderBy(f => f.Area).ThenBy(f => f.AreaIndex).ToList();
             var data = Fields.Where(f => f.Visible && f.Area == PivotArea.DataArea && Idx(f) >= 0).OrderBy(f => f.AreaIndex).ToList();
