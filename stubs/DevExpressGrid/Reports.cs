@@ -174,12 +174,12 @@ namespace DevExpress.XtraPivotGrid
         {
             foreach (var e in d.Root.Elements("Field"))
             {
-                var f = Fields[(string)e.Attribute("FieldName")]; if (f == null) { f = new PivotGridField((string)e.Attribute("FieldName"), PivotArea.FilterArea) { Caption = (string)e.Attribute("Caption") }; base_Add(f); }
+                var f = Fields[(string)e.Attribute("FieldName")]; if (f == null) { f = new PivotGridField((string)e.Attribute("FieldName"), PivotArea.FilterArea) { Caption = (string)e.Attribute("Caption") }; AddField(f); }
                 f.Area = (PivotArea)Enum.Parse(typeof(PivotArea), (string)e.Attribute("Area")); f.AreaIndex = (int)e.Attribute("AreaIndex"); f.Visible = (bool)e.Attribute("Visible"); f.SummaryType = (PivotSummaryType)Enum.Parse(typeof(PivotSummaryType), (string)e.Attribute("SummaryType"));
             }
             filter = (string)d.Root.Attribute("Filter") ?? ""; RefreshData();
         }
-        void base_Add(PivotGridField f) => Fields.Add(f);
+        void AddField(PivotGridField f) => Fields.Add(f);
         public void SaveLayoutToXml(string path) => Layout().Save(path);
         public void SaveLayoutToXml(string path, object o) => SaveLayoutToXml(path);
         public void SaveLayoutToStream(Stream s) => Layout().Save(s);
