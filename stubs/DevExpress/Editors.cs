@@ -688,7 +688,7 @@ namespace DevExpress.XtraEditors
         protected internal override void OnPropertiesChanged()
         {
             Check.Text = Properties.Caption; Check.AutoCheck = !Properties.ReadOnly;
-            Check.Appearance = Properties.CheckStyle == CheckStyles.Radio ? Appearance.Normal : Appearance.Normal;
+            Check.Appearance = Appearance.Normal;
             base.OnPropertiesChanged();
         }
         public override string Text { get => Properties.Caption; set => Properties.Caption = value; }

@@ -874,7 +874,7 @@ namespace DevExpress.XtraGrid.Views.Base
             s = System.Text.RegularExpressions.Regex.Replace(s, @"EndsWith\(\s*(\[[^\]]+\])\s*,\s*'([^']*)'\s*\)", "$1 LIKE '%$2'", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             s = System.Text.RegularExpressions.Regex.Replace(s, @"(\[[^\]]+\])\s+Is\s+Null", "$1 IS NULL", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
             s = System.Text.RegularExpressions.Regex.Replace(s, @"Trim\(\s*(\[[^\]]+\])\s*\)", "TRIM(CONVERT($1, 'System.String'))", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
-            return s.Replace("==", "=").Replace("!=", "<>").Replace("#", "#");
+            return s.Replace("==", "=").Replace("!=", "<>");
         }
     }
 
