@@ -24,8 +24,7 @@ namespace DevExpress.XtraPrinting
             if (ds is DataSet set && string.IsNullOrEmpty(member)) ds = set.Tables.Count > 0 ? set.Tables[0] : null;
             var list = ds == null ? null : ListBindingHelper.GetList(ds, member ?? "") as IEnumerable;
             if (list == null) return (new string[0], new List<object[]>());
-            var props = ListBindingHelper.GetListItemProperties(list);
-            var ps = props.Cast<PropertyDescriptor>().ToList();
+            var ps = ListBindingHelper.GetListItemProperties(list).Cast<PropertyDescriptor>().ToList();
             var rows = new List<object[]>();
             if (list != null) foreach (var item in list) rows.Add(ps.Select(p => { try { return p.GetValue(item); } catch (Exception) { return null; } }).ToArray());
             return (ps.Select(p => p.DisplayName).ToArray(), rows);
@@ -125,7 +124,6 @@ namespace DevExpress.XtraPivotGrid
         (string[] cols, List<object[]> rows) Compute()
         {
             var (names, rows) = Rows.Read(dataSource, DataMember);
-            var (_, raw) = Rows.Read(dataSource, DataMember);
             int Idx(PivotGridField f) => Array.IndexOf(names, f.FieldName);
             var keys = Fields.Where(f => f.Visible && (f.Area == PivotArea.RowArea || f.Area == PivotArea.ColumnArea) && Idx(f) >= 0).OrderBy(f => f.Area).ThenBy(f => f.AreaIndex).ToList();
             var data = Fields.Where(f => f.Visible && f.Area == PivotArea.DataArea && Idx(f) >= 0).OrderBy(f => f.AreaIndex).ToList();
@@ -176,12 +174,12 @@ namespace DevExpress.XtraPivotGrid
         {
             foreach (var e in d.Root.Elements("Field"))
             {
-                var f = Fields[(string)e.Attribute("FieldName")]; if (f == null) { f = new PivotGridField((string)e.Attribute("FieldName"), PivotArea.FilterArea) { Caption = (string)e.Attribute("Caption") }; base_Add(f); }
+                var f = Fields[(string)e.Attribute("FieldName")]; if (f == null) { f = new PivotGridField((string)e.Attribute("FieldName"), PivotArea.FilterArea) { Caption = (string)e.Attribute("Caption") }; AddField(f); }
                 f.Area = (PivotArea)Enum.Parse(typeof(PivotArea), (string)e.Attribute("Area")); f.AreaIndex = (int)e.Attribute("AreaIndex"); f.Visible = (bool)e.Attribute("Visible"); f.SummaryType = (PivotSummaryType)Enum.Parse(typeof(PivotSummaryType), (string)e.Attribute("SummaryType"));
             }
             filter = (string)d.Root.Attribute("Filter") ?? ""; RefreshData();
         }
-        void base_Add(PivotGridField f) => Fields.Add(f);
+        void AddField(PivotGridField f) => Fields.Add(f);
         public void SaveLayoutToXml(string path) => Layout().Save(path);
         public void SaveLayoutToXml(string path, object o) => SaveLayoutToXml(path);
         public void SaveLayoutToStream(Stream s) => Layout().Save(s);
