@@ -198,39 +198,6 @@ f.FactDate between  @FDate and @TDate" + (strwer??""));
                             MessageBox.Show(parameters[1].Value.ToString()); return;
                         }
                         LoadOrder();
-                        return;
-                        SqlParameter[] parameters2 = new SqlParameter[5];
-                        for (int i = 0; i < parameters2.Length; i++)
-                            parameters2[i] = new SqlParameter();
-
-                        parameters2[0].Value = 0;
-                        parameters2[0].ParameterName = "@OK";
-                        parameters2[0].SqlDbType = System.Data.SqlDbType.Int;
-                        parameters2[0].Direction = ParameterDirection.Output;
-
-                        parameters2[1].Value = 0;
-                        parameters2[1].ParameterName = "@ErrorMessage";
-                        parameters2[1].SqlDbType = System.Data.SqlDbType.NVarChar;
-                        parameters2[1].Direction = ParameterDirection.Output;
-                        parameters2[1].Size = 300;
-
-                        parameters2[2].Value = 13;
-                        parameters2[2].ParameterName = "@TypeNo";
-                        parameters2[2].SqlDbType = System.Data.SqlDbType.Int;
-
-                        parameters2[3].Value = gridBasket.GetValue("FinancYear").ToString();
-                        parameters2[3].ParameterName = "@FinancYear";
-                        parameters2[3].SqlDbType = System.Data.SqlDbType.NVarChar;
-
-                        parameters2[4].Value = gridBasket.GetValue("FactNo").ToString();
-                        parameters2[4].ParameterName = "@FactNo";
-                        parameters2[4].SqlDbType = System.Data.SqlDbType.Int;
-                        Utility.ExecuteNonQuery(Utility.cnn, CommandType.StoredProcedure, "Fact_DeleteNew", parameters2);
-                        if (Int32.Parse(parameters2[0].Value.ToString()) == 0)
-                        {
-                            MessageBox.Show(parameters2[1].Value.ToString()); return;
-                        }
-                        LoadOrder();
                     }
                 }
             }
