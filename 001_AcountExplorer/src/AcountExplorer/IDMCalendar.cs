@@ -258,6 +258,9 @@ namespace AcountExplorer
         /// </summary>
         private void DoingDown()
         {
+            int typedValue;
+            if (temptxt != null && !int.TryParse(temptxt.Text, out typedValue))
+                return;
             if (temptxt != null)
             {
                 switch (temptxt.Name)
@@ -314,8 +317,13 @@ namespace AcountExplorer
         private void SetDateTime()
         {
             // pc.ToDateTime throws ArgumentOutOfRangeException when the day exceeds the month's
-            // length. The callers clamp the day when the month changes, but not when the year
-            // changes.
+            // length, so the day is clamped to the length of the month shown in the boxes.
+            maxDay = pc.GetDaysInMonth(Persianyear, PersianMonth);
+            if (PersianDay > maxDay)
+            {
+                isKeyDown = false;
+                txtDay.Text = maxDay.ToString();
+            }
             currentDateTime = pc.ToDateTime(Persianyear, PersianMonth, PersianDay, 0, 0, 0, 0);
             curentDay = currentDateTime.Day;
             curentMonth = currentDateTime.Month;
@@ -366,6 +374,9 @@ namespace AcountExplorer
         /// </summary>
         private void DoingUP()
         {
+            int typedValue;
+            if (temptxt != null && !int.TryParse(temptxt.Text, out typedValue))
+                return;
             if (temptxt != null)
                 switch (temptxt.Name)
                 {
@@ -552,9 +563,9 @@ namespace AcountExplorer
                     if (txtDay.Text.Length == 2)
                     {
 
-                        // maxDay still holds the month length from the last SetDateTime or
-                        // SetPersianDate, so it must be current before a day is checked here. A
-                        // single-digit day is never validated by this branch.
+                        // maxDay is refreshed from the year and month boxes before a day is
+                        // checked here. A single-digit day is never validated by this branch.
+                        maxDay = pc.GetDaysInMonth(int.Parse(txtYear.Text), int.Parse(txtMonth.Text));
                         if (int.Parse(txtDay.Text) > maxDay || int.Parse(txtDay.Text) < 1)
                         {
                             MessageBox.Show("روز وارد شده معتبر نمی باشد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error);
