@@ -235,9 +235,9 @@ namespace CreateClearDisk
         {
             if (reciverBank == enmReciverBank.Tejarat)
             {
-                foreach (int currentSelectedRow in selectedRows)
+                using (StreamWriter fileContent = new StreamWriter(path, false))
                 {
-                    using (StreamWriter fileContent = new StreamWriter(path, true))
+                    foreach (int currentSelectedRow in selectedRows)
                     {
                         fileContent.WriteLine(createTejaratClear(gridViewCheq.GetRowCellValue(currentSelectedRow, "EconomicCode").ToString(), gridViewCheq.GetRowCellValue(currentSelectedRow, "Account").ToString(), gridViewCheq.GetRowCellValue(currentSelectedRow, "CheqNo").ToString(), gridViewCheq.GetRowCellValue(currentSelectedRow, "BankCode").ToString(), getReciverBankCode(), txtReciverBranchCode.Text, gridViewCheq.GetRowCellValue(currentSelectedRow, "price").ToString(), gridViewCheq.GetRowCellValue(currentSelectedRow, "StrCheqDate").ToString(), txtReciverAccountNo.Text));
                     }
@@ -1064,6 +1064,9 @@ namespace CreateClearDisk
             {
                 case "18":
                     reciverBank = enmReciverBank.Tejarat;
+                    break;
+                default:
+                    reciverBank = 0;
                     break;
             }
         }
