@@ -330,7 +330,7 @@ END", idRD, idRD, DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), string.Empty, fi
                 List<XElement> xExtension_QuantityElement = eventXmlList[i].Element("extension").Element("quantityList").Elements("quantityElement").ToList();
                 List<XElement> xExtension_SourceList = eventXmlList[i].Element("extension").Element("sourceList").Descendants().ToList();
                 // Inserts the log row only if none exists. Each chunk's PostSubmit then overwrites
-                // the same row, so the last chunk's result is the one kept.
+                // the same row until a chunk fails, so the first failure is the one kept.
                 new TTACBiz().PreSubmit(idRD);
                 try
                 {
@@ -397,9 +397,10 @@ END", idRD, idRD, DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), string.Empty, fi
                         // 250 quantity elements give chunks of 100, 100 and 50.
                         List<List<XElement>> chunkedArrays = SplitMyArray(xExtension_QuantityElement, 100);
 
+                    bool chunkFailed = false;
                     foreach (List<XElement> chunk in chunkedArrays)
                     {
-                        QuantityElement[] _quantityList = new QuantityElement[chunk.Count];
+                        QuantityElement[] _quantityList = new QuantityElement[chunk.Count(x => !string.IsNullOrEmpty(x.Element("epcClass").Value))];
 
                         for (int correctIndex = 0, j = 0; j < chunk.Count; j++)
                         {
@@ -453,7 +454,8 @@ END", idRD, idRD, DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"), string.Empty, fi
                         message = string.Format("StatusCode:{0} - {1}", response.StatusCode, response.Message);
                         ResponseId = response.StatusCode;
                         client.Close();
-                        new TTACBiz().PostSubmit(idRD, message, ResponseId);
+                        if (!chunkFailed) new TTACBiz().PostSubmit(idRD, message, ResponseId);
+                        chunkFailed |= ResponseId != 0;
                     }
                 }
                 catch (Exception ex)
