@@ -225,10 +225,11 @@ namespace ZenriRia.Biz
                                 myMd = DateTime.Parse("2014-11-20");
 
                             DateTime myXD = DateTime.Now.Date.AddYears(1);
-                            // TryParse always assigns its out value: on failure myMd becomes
-                            // DateTime.MinValue. So this line, not the default above it, sets
-                            // myMd.
-                            DateTime.TryParse(detail.MD, out myMd);
+                            // Only a parsed MD replaces myMd; when MD cannot be parsed the
+                            // default above is kept.
+                            DateTime parsedMd;
+                            if (DateTime.TryParse(detail.MD, out parsedMd))
+                                myMd = parsedMd;
                             // A missing expiry is set to two years after MD, for example MD
                             // 2015-03-01 gives XD 2017-03-01.
                             if (detail.XD.Contains("____"))
@@ -347,9 +348,11 @@ namespace ZenriRia.Biz
                                 myMd = DateTime.Parse("2014-11-20");
 
                             DateTime myXD = DateTime.Now.Date.AddYears(1);
-                            // As in the other senders, TryParse overwrites myMd, with MinValue
-                            // when MD cannot be parsed.
-                            DateTime.TryParse(detail.MD, out myMd);
+                            // As in the other senders, only a parsed MD replaces the default
+                            // myMd.
+                            DateTime parsedMd;
+                            if (DateTime.TryParse(detail.MD, out parsedMd))
+                                myMd = parsedMd;
                             if (detail.XD.Contains("____"))
                                 myXD = myMd.AddYears(2);
                             else
@@ -398,11 +401,15 @@ namespace ZenriRia.Biz
                         return response;
                 #endregion "SEND DATA"
             }
-            catch 
+            catch (Exception ex)
             {
-                // Any failure, including a bad FactDate or a service fault, comes back as an empty
-                // CaptureResponse with default StatusCode and Message.
-                return new CaptureResponse();
+                // Any failure, including a bad FactDate or a service fault, comes back as a
+                // CaptureResponse with StatusCode 255 and the exception text as Message.
+                return new CaptureResponse()
+                {
+                    StatusCode = 255,
+                    Message = string.Format("{0}::{1}", ex.Message, ex.InnerException),
+                };
             }
             
         }
@@ -486,9 +493,11 @@ namespace ZenriRia.Biz
                             myMd = DateTime.Parse("2014-11-20");
 
                         DateTime myXD = DateTime.Now.Date.AddYears(1);
-                        // TryParse assigns myMd on both outcomes, so the placeholder branch above
-                        // has no lasting effect.
-                        DateTime.TryParse(detail.MD, out myMd);
+                        // Only a parsed MD replaces myMd, so the placeholder branch above keeps
+                        // its effect.
+                        DateTime parsedMd;
+                        if (DateTime.TryParse(detail.MD, out parsedMd))
+                            myMd = parsedMd;
                         if (detail.XD.Contains("____"))
                             myXD = myMd.AddYears(2);
                         else
