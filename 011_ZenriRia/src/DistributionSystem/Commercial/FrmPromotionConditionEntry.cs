@@ -305,6 +305,7 @@ namespace ZenriRia.DistributionSystem.Commercial
                 prm[1].ParameterName = "@ConditionID";
                 prm[1].SqlDbType = System.Data.SqlDbType.Int;
 
+                if (gridPrize.GetValue("PrizeID") == null || gridPrize.GetValue("PrizeDetailID") == null) return;
                 prm[2].Value = gridPrize.GetValue("PrizeID").ToString();
                 prm[2].ParameterName = "@PrizeID";
                 prm[2].SqlDbType = System.Data.SqlDbType.Int;
@@ -530,6 +531,7 @@ namespace ZenriRia.DistributionSystem.Commercial
                 prm[3].SqlDbType = System.Data.SqlDbType.Int;
                 prm[3].Direction = ParameterDirection.Output;
 
+                if (gridBasket.GetValue("RegID") == null) return;
                 prm[4].Value = gridBasket.GetValue("RegID").ToString();
                 prm[4].ParameterName = "@RegID";
                 prm[4].SqlDbType = System.Data.SqlDbType.Int;
