@@ -368,8 +368,8 @@ namespace ZenriRia.DistributionSystem.Commercial
                         {
                             // Prize rows are taken from PrizeSource filtered by the condition's
                             // LevelID, not from the grid rows, so hidden levels are saved too; the
-                            // enclosing loop runs once per visible prize row, so each matching row
-                            // is added that many times.
+                            // enclosing loop stops after the first visible prize row, so each
+                            // matching row is added once.
                             DataRow[] rowsPirze = PrizeSource.Select("LevelID = " + cd.Cells["LevelID"].Value);
                             foreach (DataRow row in rowsPirze)
                             {
@@ -393,6 +393,7 @@ namespace ZenriRia.DistributionSystem.Commercial
                                 dtPrize.Rows.Add(tmpPrize);
                             }
                             dtPrize.AcceptChanges();
+                            break;
                         }
                     }
 
@@ -613,10 +614,11 @@ namespace ZenriRia.DistributionSystem.Commercial
                             e.Column.DataMember == "PrizePercent" || e.Column.DataMember == "PrizePercentSupplier" ||
                             e.Column.DataMember == "PrizePaymentDay" || e.Column.DataMember == "PrizePaymentDaySupplier")
                         {
-                            // The row is found by PrizeDetailID and GoodCode together; indexing
-                            // [0] throws when nothing matches, so the null check after it never
-                            // sees an empty result.
-                            DataRow dr = PrizeSource.Select("PrizeDetailID =" + gridPrize.CurrentRow.Cells["PrizeDetailID"].Value.ToString() + " And GoodCode ='" + gridPrize.CurrentRow.Cells["GoodCode"].Value + "'")[0];
+                            // The row is found by PrizeDetailID, GoodCode and LevelID together; a
+                            // null PrizeDetailID matches template prizes. Indexing [0] throws when
+                            // nothing matches, so the null check after it never sees an empty
+                            // result.
+                            DataRow dr = PrizeSource.Select(PrizeRowFilter(gridPrize.CurrentRow))[0];
 
                             if (dr == null)
                             {
@@ -646,6 +648,13 @@ namespace ZenriRia.DistributionSystem.Commercial
             }
         }
 
+        private string PrizeRowFilter(GridEXRow row)
+        {
+            object id = row.Cells["PrizeDetailID"].Value;
+            string idFilter = (id == null || id == DBNull.Value) ? "PrizeDetailID IS NULL" : "PrizeDetailID =" + id.ToString();
+            return idFilter + " And GoodCode ='" + row.Cells["GoodCode"].Value + "' And LevelID = " + row.Cells["LevelID"].Value;
+        }
+
         private void gridPrize_LinkClicked(object sender, ColumnActionEventArgs e)
         {
             if (gridPrize.RowCount > 0)
@@ -665,10 +674,14 @@ namespace ZenriRia.DistributionSystem.Commercial
                                 cr.EndEdit();
                             }
 
-                            // The table read back is the copy made by LoadPrize, so PrizeSource
-                            // then holds only the selected level's prizes.
-                            PrizeSource = (DataTable)gridPrize.DataSource;
+                            // The selected level's prizes in PrizeSource are replaced by the rows
+                            // left in the copy made by LoadPrize; other levels are kept.
+                            DataTable dtLevel = (DataTable)gridPrize.DataSource;
+                            dtLevel.AcceptChanges();
+                            foreach (DataRow old in PrizeSource.Select("ConditionID = " + gridCondition.GetValue("ConditionID") + " and  LevelID = " + gridCondition.GetValue("LevelID")))
+                                old.Delete();
                             PrizeSource.AcceptChanges();
+                            PrizeSource.Merge(dtLevel);
                         }
                         else if (e.Column.DataMember == "GoodCode")
                         {
@@ -684,13 +697,12 @@ namespace ZenriRia.DistributionSystem.Commercial
 
                             if (frm.DT != null && frm.DT.Rows.Count != 0)
                             {
+                                // Every good picked in the selector overwrites the same prize
+                                // row, so with several picks only the last one stays; the row is
+                                // looked up once, before its GoodCode changes.
+                                DataRow dr = PrizeSource.Select("PrizeDetailID =" + gridPrize.CurrentRow.Cells["PrizeDetailID"].Value.ToString() + " And GoodCode ='" + gridPrize.CurrentRow.Cells["GoodCode"].Value + "'")[0];
                                 for (int i = 0; i < frm.DT.Rows.Count; i++)
                                 {
-                                    // Every good picked in the selector overwrites the same prize
-                                    // row, so with several picks only the last one stays; after
-                                    // the first pass the old GoodCode no longer matches and [0]
-                                    // throws.
-                                    DataRow dr = PrizeSource.Select("PrizeDetailID =" + gridPrize.CurrentRow.Cells["PrizeDetailID"].Value.ToString() + " And GoodCode ='" + gridPrize.CurrentRow.Cells["GoodCode"].Value + "'")[0];
 
                                     if (dr != null)
                                     {
@@ -917,12 +929,17 @@ WHERE        (p.CatCode = 11) AND ( ConditionID = " + ConditionID + ") ";
         private void btnSaveTeplete_Click(object sender, EventArgs e)
         {
             string str = "";
-            // The title is required; focus goes to the number box.
+            // The title and the number are required; focus goes to the number box.
             if (TxtTDesc.Text.Trim() == "")
             {
                 MessageBox.Show("عنوان مشخص گردد");
                 txtTNo.Focus();
 
+            }
+            else if (txtTNo.Text.Trim() == "")
+            {
+                MessageBox.Show("شماره مشخص گردد");
+                txtTNo.Focus();
             }
             else
             {
@@ -945,8 +962,7 @@ WHERE        (p.CatCode = 11) AND ( ConditionID = " + ConditionID + ") ";
                         {
                             DataRow item = GridPrizes[i];
                             // NewRow needs the columns of a template query, so LoadDataTemplete
-                            // must have run before; with no number given the empty table from
-                            // construction has no columns and this throws.
+                            // must have run before.
                             DataRow drTemplete = PrizeTempleteSource.NewRow();
 
                             drTemplete.BeginEdit();
@@ -1072,8 +1088,8 @@ WHERE        (p.CatCode = 11) AND ( ConditionID = " + ConditionID + ") ";
                         if (gridTemplete.CurrentRow.RowType == RowType.Record)
                         {
                             // The delete branch runs only for a column whose DataMember is
-                            // "Delete".
-                            if (e.Column.DataMember == "Delete")
+                            // "Deleted".
+                            if (e.Column.DataMember == "Deleted")
                             {
                                 DelItemFromTemplete();
                             }
@@ -1081,8 +1097,8 @@ WHERE        (p.CatCode = 11) AND ( ConditionID = " + ConditionID + ") ";
                             {
                                 // A template can be loaded only when the first basket row has a
                                 // good, because every loaded prize takes that good; an empty
-                                // basket throws on GetRow(0).
-                                if (gridBasket.GetRow(0).Cells["GoodCode"].Value.ToString().Trim() == "")
+                                // basket gets the same message.
+                                if (gridBasket.RowCount == 0 || gridBasket.GetRow(0).Cells["GoodCode"].Value.ToString().Trim() == "")
                                 {
                                     MessageBox.Show("ابتدا کالا در سبد کالا مشخص گردد");
                                     gridBasket.Focus();
