@@ -137,7 +137,7 @@ namespace ZenriRia.DistributionSystem.Commercial
         private void btnOk_Click(object sender, EventArgs e)
         {
             var ite = cmbProType.CheckedItems;
-            string Where = "-1";
+            string Where = "";
             string P = "-5";
 
             foreach (RadCheckedListDataItem itt in ite)
@@ -592,6 +592,8 @@ WHERE        (h.ConditionID = " + ConditionID + ") and  (h.LevelID = " + gridCon
             {
                 System.Windows.Forms.MessageBox.Show(@"دسترسی ندارید");return;
             }
+            if (gridPromotion.CurrentRow == null || gridPromotion.CurrentRow.RowType != RowType.Record)
+                return;
             if ((byte)gridPromotion.GetValue("PromotionStatus") == 1)
             {
                 System.Windows.Forms.MessageBox.Show(@" بخشنامه فوق فعال می باشد ابتدا ابطال سپس حذف گردد. "); return;
@@ -668,6 +670,9 @@ WHERE        (h.ConditionID = " + ConditionID + ") and  (h.LevelID = " + gridCon
                 System.Windows.Forms.MessageBox.Show(@"دسترسی ندارید"); return;
             }
 
+            if (gridPromotion.CurrentRow == null || gridPromotion.CurrentRow.RowType != RowType.Record)
+                return;
+
             if (System.Windows.Forms.MessageBox.Show(@"آیا برای ابطال مطمئن هستید؟", "سوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) == System.Windows.Forms.DialogResult.No)
                 return;
 
@@ -715,6 +720,9 @@ WHERE        (h.ConditionID = " + ConditionID + ") and  (h.LevelID = " + gridCon
             {
                 System.Windows.Forms.MessageBox.Show(@"دسترسی ندارید"); return;
             }
+
+            if (gridPromotion.CurrentRow == null || gridPromotion.CurrentRow.RowType != RowType.Record)
+                return;
 
             if (System.Windows.Forms.MessageBox.Show(@"آیا برای اجرا مطمئن هستید؟", "سوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) == System.Windows.Forms.DialogResult.No)
                 return;
