@@ -1,4 +1,4 @@
-using System;
+﻿using System;
 using System.Data;
 using System.Windows.Forms;
 using System.Data.SqlClient;
@@ -92,8 +92,8 @@ namespace ZenriRia.DistributionSystem.Commercial
             }
 
             // For prize type 4, earlier rows are dropped so only this entry is sent. For other
-            // types, dt keeps rows from earlier clicks on this form, and the whole table is sent
-            // each time.
+            // types, dt keeps no earlier rows: a rejected row is taken out again below, and a
+            // saved one closes the form.
             if (PrizeType == 4)
             {
                 dt.Rows.Clear();
@@ -165,10 +165,11 @@ namespace ZenriRia.DistributionSystem.Commercial
             param[5].SqlDbType = SqlDbType.Int;
 
             Utility.ExecuteNonQuery(Utility.cnn, CommandType.StoredProcedure, "S_Ins_PromotionPrize", param);
-            // @OK is 0 when saving fails. The form then stays open and the row just added remains
-            // in dt.
+            // @OK is 0 when saving fails. The form then stays open and the row just added is
+            // taken out of dt.
             if (int.Parse(param[3].Value.ToString()) == 0)
             {
+                dt.Rows.Remove(dr);
                 System.Windows.Forms.MessageBox.Show("خطا در ثبت");
             }
             else
