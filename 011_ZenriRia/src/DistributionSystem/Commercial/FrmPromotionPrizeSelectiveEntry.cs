@@ -278,12 +278,12 @@ WHERE        (h.ConditionID = " + ConditionID + ") and  (h.LevelID = " + LevelID
 
         }
         /// <summary>
-        /// Shared by every amount text box. Any key outside '0' to '9' is swallowed, so no sign or
-        /// decimal separator can be typed.
+        /// Shared by every amount text box. Any key outside '0' to '9' other than Backspace is
+        /// swallowed, so no sign or decimal separator can be typed.
         /// </summary>
         private void txtAmountA_KeyPress(object sender, KeyPressEventArgs e)
         {
-            if (e.KeyChar < '0' || e.KeyChar > '9')
+            if ((e.KeyChar < '0' || e.KeyChar > '9') && e.KeyChar != '\b')
                 e.Handled = true;
         }
 
