@@ -140,11 +140,18 @@ WHERE        (t.ClassType = 2) and i.DetailClass in (select classcode FROM      
         private void radMenuItem3_Click(object sender, EventArgs e)
         {
             this.Cursor = Cursors.WaitCursor;
-            // The current row is captured before the reload and restored after it, so the entry
-            // form receives freshly loaded values for the same record.
-            GridEXRow gr = gridBatch.CurrentRow;
+            // The current record's key is captured before the reload and its row restored after it,
+            // so the entry form receives freshly loaded values for the same record.
+            object key = gridBatch.GetValue("DetailAccCode");
             LoadData();
-            gridBatch.MoveTo(gr);
+            foreach (GridEXRow gr in gridBatch.GetRows())
+            {
+                if (object.Equals(gr.Cells["DetailAccCode"].Value, key))
+                {
+                    gridBatch.MoveTo(gr);
+                    break;
+                }
+            }
             FrmCustomerEntry frm = new FrmCustomerEntry();
             frm.Customer = gridBatch.GetValue("DetailAccCode").ToString();
             frm.CustomerName = gridBatch.GetValue("DetailAccDesc").ToString();
