@@ -113,6 +113,11 @@ WHERE        (t.ClassType = 2) and i.DetailClass in (select classcode FROM      
             GridEXRow myRow = gridBatch.CurrentRow;
             LoadData();
             gridBatch.MoveTo(myRow);
+            if (gridBatch.GetValue("DetailAccCode") == null)
+            {
+                this.Cursor = System.Windows.Forms.Cursors.Default;
+                return;
+            }
             FrmCustomerEntry frm = new FrmCustomerEntry();
             frm.Customer = gridBatch.GetValue("DetailAccCode").ToString();
             frm.CustomerName = gridBatch.GetValue("DetailAccDesc").ToString();
