@@ -91,7 +91,7 @@ FROM            S_CustomerDenyToPromotion) aa where id=1 ) cc on cc.CustomerID=i
 WHERE        (t.ClassType in ( 2,3)) and i.DetailClass in (select classcode FROM            Z_UserSys INNER JOIN
                          I_UserTypeDetailClassAllow ON Z_UserSys.SysCode = I_UserTypeDetailClassAllow.SysCode
 						  AND Z_UserSys.UserTypeCode = I_UserTypeDetailClassAllow.UserTypeCode
-						  where     (Z_UserSys.UserCode = 1) AND (I_UserTypeDetailClassAllow.AllowFlag = 1)) " + where);
+						  where     (Z_UserSys.UserCode = " + int.Parse(JMPUB.Pub1.MyUserCode) + @") AND (I_UserTypeDetailClassAllow.AllowFlag = 1)) " + where);
 
 
 
