@@ -146,7 +146,7 @@ namespace ZenriRia.DistributionSystem
                 MessageBox.Show("تعداد سهمیه را وارد کنید");
                 return;
             }
-            if (cmbPGroup.SelectedIndex < 0)
+            if (cmbType.SelectedIndex < 0)
             {
                 MessageBox.Show("نوع اعمال را انتخاب کنید");
                 return;
@@ -188,6 +188,11 @@ namespace ZenriRia.DistributionSystem
             {
                 // The loop runs backwards so that deleting a row does not shift rows not yet
                 // visited.
+                for (int i = dtPCode.Rows.Count - 1; i >= 0; i--)
+                {
+                    if (dtPCode.Rows[i]["PCode"].ToString() == (gridPermision.GetValue("PCode")).ToString())
+                        dtPCode.Rows[i].Delete();
+                }
                 for (int i = DTPCode.Rows.Count - 1; i >= 0; i--)
                 {
                     var dr = DTPCode.Rows[i];
@@ -312,8 +317,8 @@ namespace ZenriRia.DistributionSystem
                     {
                         MessageBox.Show("شما دسترسی به مشتریان ندارید");
                         e.Cancel = true;
-                        // Clearing the selection after cancelling makes uiButton5 and radButton2
-                        // refuse to go on until an allowed group is picked.
+                        // Clearing the selection after cancelling makes uiButton5 refuse to go on
+                        // until an allowed group is picked.
                         cmbPGroup.SelectedIndex = -1;
                     }
                 }
