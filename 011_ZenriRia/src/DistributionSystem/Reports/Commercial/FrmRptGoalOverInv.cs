@@ -132,15 +132,15 @@ WHERE H.FinancYear = @fy
 select g.InvCode,v.InvName,
 isnull(t.CurPrice,0)CurPrice,isnull(t.CurPay,0)CurPay,g.SalesGoalDaily ,g.VosolGoalDaily
 ,
-cast(isnull((nullif(isnull(t.CurPrice,0),0)*100)/nullif(g.SalesGoalDaily,1),0) as char(4)) PerCurSale,
-cast(isnull((nullif(isnull(t.CurPay,0),0)*100)/nullif(g.VosolGoalDaily,1),0) as char(4)) PerCurPay,
+cast(isnull((nullif(isnull(t.CurPrice,0),0)*100)/nullif(g.SalesGoalDaily,0),0) as char(4)) PerCurSale,
+cast(isnull((nullif(isnull(t.CurPay,0),0)*100)/nullif(g.VosolGoalDaily,0),0) as char(4)) PerCurPay,
 g.SalesGoalDaily*@DayCount SalesGoalU,g.VosolGoalDaily*@DayCount VosolGoalU
 ,isnull(t.Price,0)Price,isnull(t.Pay,0)Pay,
 cast(isnull((nullif(isnull(t.Price,0),0)*100)/nullif((g.SalesGoalDaily*@DayCount),0),0) as char(4)) PerUSale,
 cast(isnull((nullif(isnull(t.Pay,0),0)*100)/nullif((g.VosolGoalDaily*@DayCount),0),0) as char(4)) PerUPay,
 g.SalesGoal,g.VosolGoal
-,cast(isnull((nullif(isnull(t.Price,0),0)*100)/nullif(g.SalesGoal,1),0) as char(4)) PerAllSale,
-cast(isnull((nullif(isnull(t.Pay,0),0)*100)/nullif(g.VosolGoal,1),0) as char(4)) PerAllPay
+,cast(isnull((nullif(isnull(t.Price,0),0)*100)/nullif(g.SalesGoal,0),0) as char(4)) PerAllSale,
+cast(isnull((nullif(isnull(t.Pay,0),0)*100)/nullif(g.VosolGoal,0),0) as char(4)) PerAllPay
 ,isnull(ss.StockBPrice,0)StockBPrice,isnull(ss.StockSPrice,0)StockSPrice
  from @Ret g left outer join 
 (select InvCode,sum(case when FDate=@CurDate  then isnull(Price,0) else 0 end) CurPrice
@@ -473,8 +473,8 @@ FROM            RecPay AS R INNER JOIN  RecPayItem AS RI ON RI.idRP = R.idRP inn
 				ReceiveDate between @StartDate and @EndDate and InvCode=@InvCode group by InvCode,StrReceiveDate
 
 select g.InvCode,v.InvName,t.FDate
-,cast(isnull(nullif(isnull(t.CurPrice,0)*100,0),0)/g.SalesGoalDaily as char(4)) PerSale,
-cast(isnull(nullif(isnull(t.CurPay,0),0)*100,0)/g.VosolGoalDaily as char(4)) PerPay
+,cast(isnull(isnull(nullif(isnull(t.CurPrice,0)*100,0),0)/nullif(g.SalesGoalDaily,0),0) as char(4)) PerSale,
+cast(isnull(isnull(nullif(isnull(t.CurPay,0),0)*100,0)/nullif(g.VosolGoalDaily,0),0) as char(4)) PerPay
 ,isnull(t.Price,0)Price,isnull(t.Pay,0)Pay
  from @Ret g left outer join 
 (select InvCode,FDate,sum(isnull(Price,0)) CurPrice
