@@ -27,6 +27,10 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
         private Telerik.WinControls.UI.RadGroupBox radGroupBox2;
         private GridEX gridTypeTran;
         private GridEX gridDetail;
+        private string typeInvCode;
+        private string typeGoodCode;
+        private string typeStartDate;
+        private string typeEndDate;
         private System.ComponentModel.IContainer components = null;
 
         public FrmRptGoodTrans()
@@ -147,6 +151,10 @@ group by h.TypeNo,g.RecDlvTypeDsc");
                         DataView dv = new DataView(dt);
                         dv.Sort = "TypeNo";
                         gridTypeTran.DataSource = dv;
+                        typeInvCode = gridInv.GetValue("InvCode").ToString();
+                        typeGoodCode = ucProd.ID;
+                        typeStartDate = startdate.TextDate;
+                        typeEndDate = enddate.TextDate;
 
                         // Same filter as the type counts above, so every TypeNo counted there has
                         // its lines here. Amount is cast to bigint for display, but SumPrice uses
@@ -181,13 +189,13 @@ where StrDate between '" + SqlText(startdate.TextDate) + "' and '" + SqlText(end
             if (e.Column.DataMember == "TranCount")
             {
                 Sales.FrmShowGoodDocTran frm = new Sales.FrmShowGoodDocTran();
-                frm.GoodCode = ucProd.ID;
+                frm.GoodCode = typeGoodCode;
                 frm.TypeNo = gridTypeTran.GetValue("TypeNo").ToString();
-                // Reads InvCode from gridInv's current row at the time of the click, so it matches
-                // the shown types only while that row is still the one last double-clicked.
-                frm.InvCode = gridInv.GetValue("InvCode").ToString();
-                frm.startdate = startdate.TextDate;
-                frm.enddate = enddate.TextDate;
+                // Uses the warehouse, product and dates saved when the type counts were loaded,
+                // so it matches the shown types.
+                frm.InvCode = typeInvCode;
+                frm.startdate = typeStartDate;
+                frm.enddate = typeEndDate;
                 frm.ShowDialog();
             }
         }
