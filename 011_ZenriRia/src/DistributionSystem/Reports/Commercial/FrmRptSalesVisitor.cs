@@ -19,12 +19,23 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
 
         /// <summary>
         /// Builds a quoted T-SQL string literal by doubling each single quote, so O'Hara becomes
-        /// 'O''Hara'. Every value put into the queries here goes through this. The user code in
-        /// btnOk_Click is the one exception and is concatenated raw.
+        /// 'O''Hara'. Every value put into the queries here goes through this. The user code is
+        /// the one exception and is concatenated raw.
         /// </summary>
         private static string SqlLiteral(object value)
         {
             return "'" + Convert.ToString(value).Replace("'", "''") + "'";
+        }
+
+        /// <summary>
+        /// Keeps only rows in the warehouses this user's type may see (AllowFlag = 1).
+        /// </summary>
+        private static string AllowedInvFilter()
+        {
+            return @" and f.InvCode in (SELECT I_UserTypeInvAllow.InvCode
+FROM Z_UserSys INNER JOIN
+I_UserTypeInvAllow ON Z_UserSys.SysCode = I_UserTypeInvAllow.SysCode AND Z_UserSys.UserTypeCode = I_UserTypeInvAllow.UserTypeCode
+WHERE (Z_UserSys.UserCode =" + JMPUB.Pub1.MyUserCode + ") AND (I_UserTypeInvAllow.AllowFlag = 1))";
         }
 
         private void btnOk_Click(object sender, EventArgs e)
@@ -34,8 +45,8 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
             // 1), then keeps only FactV rows in those warehouses. TypeNo 12 rows count as sales
             // and TypeNo 13 rows as returns. Return quantity and value are negated, so SumAmount
             // is the net figure: 10 sold and 3 returned gives Amount 10, RetAmount -3, SumAmount
-            // 7. CountFact maps non-sale rows to 0, so the distinct count includes an extra 0
-            // whenever any return exists. CountFactRet does the same in reverse.
+            // 7. CountFact maps non-sale rows to NULL, which the distinct count ignores.
+            // CountFactRet does the same in reverse.
             var dt = Utility.DataAdapter(@"
 declare  @inv table(invcode int)
 insert into @inv 
@@ -47,8 +58,8 @@ WHERE(Z_UserSys.UserCode =" + JMPUB.Pub1.MyUserCode + ")  AND (I_UserTypeInvAllo
 select tt.InvCode,g.InvName,DetailCode2,DetailDesc2,CountFact,CountFactRet,Amount,Price,RetAmount,RetPrice
 ,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from 
 (select f.InvCode,f.DetailCode2,f.DetailDesc2,
-count(distinct case TypeNo  when 12 then  FactNo else 0 end) CountFact,
-count(distinct case TypeNo  when 13 then  FactNo else 0 end) CountFactRet,
+count(distinct case TypeNo  when 12 then  FactNo else null end) CountFact,
+count(distinct case TypeNo  when 13 then  FactNo else null end) CountFactRet,
 sum(case TypeNo  when 12 then f.Amount else 0 end) Amount,
 sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,
 sum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,
@@ -93,8 +104,8 @@ sum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else
         }
 
         /// <summary>
-        /// Lists the distinct sale invoices (TypeNo 12) for one salesperson. Unlike the summary,
-        /// this query applies no warehouse permission filter.
+        /// Lists the distinct sale invoices (TypeNo 12) for one salesperson. Like the summary,
+        /// this query applies the warehouse permission filter.
         /// </summary>
         private void LoadFact(string DetailCode2)
         {
@@ -103,7 +114,7 @@ sum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else
 ,f.AddTotal Tax,f.RedTotal Dis,f.FactPrice Total,f.GoodTotal,f.TempDocNo,f.FinancYear
  from FactV f inner join Inventory v on f.InvCode=v.InvCode
 where f.TypeNo=12 and 
-f.StrDate between  " + SqlLiteral(startdate.TextDate) + " and " + SqlLiteral(enddate.TextDate) + "  and f.DetailCode2=" + SqlLiteral(DetailCode2));
+f.StrDate between  " + SqlLiteral(startdate.TextDate) + " and " + SqlLiteral(enddate.TextDate) + "  and f.DetailCode2=" + SqlLiteral(DetailCode2) + AllowedInvFilter());
         }
         /// <summary>
         /// Shows net quantity and value per product, restricted to goods with CatCode 11. RankQty
@@ -119,7 +130,7 @@ sum(case TypeNo  when 12 then f.Amount else 0 end) Amount,
 sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,
 sum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,
 sum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice
- from FactV f where TypeNo in (12,13) and f.StrDate between " + SqlLiteral(startdate.TextDate) + @" and " + SqlLiteral(enddate.TextDate) + " and f.DetailCode2=" + SqlLiteral(DetailCode2) + @"
+ from FactV f where TypeNo in (12,13) and f.StrDate between " + SqlLiteral(startdate.TextDate) + @" and " + SqlLiteral(enddate.TextDate) + " and f.DetailCode2=" + SqlLiteral(DetailCode2) + AllowedInvFilter() + @"
  group by f.GoodCode) tt inner join Good g on g.GoodCode=tt.GoodCode
    INNER JOIN dbo.GoodGroup t2 ON g.GId=t2.GId WHERE g.CatCode=11");
             var dv = new DataView(dt);
@@ -141,7 +152,7 @@ sum(case TypeNo  when 12 then f.Amount else 0 end) Amount,
 sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,
 sum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,
 sum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice
- from FactV f  where TypeNo in (12,13) and f.StrDate between " + SqlLiteral(startdate.TextDate) + " and " + SqlLiteral(enddate.TextDate) + " and f.DetailCode2=" + SqlLiteral(DetailCode2) + @"
+ from FactV f  where TypeNo in (12,13) and f.StrDate between " + SqlLiteral(startdate.TextDate) + " and " + SqlLiteral(enddate.TextDate) + " and f.DetailCode2=" + SqlLiteral(DetailCode2) + AllowedInvFilter() + @"
  group by f.InvCode,f.DetailCode1,f.DetailDesc1) tt inner join Inventory g on g.InvCode=tt.InvCode");
             var dv = new DataView(dt);
             dv.Sort = "SumPrice desc";
