@@ -235,7 +235,9 @@ FROM GoodRecDlvV G
             string date = Utility.ReturnStrFromSql("select dbo.dton('" + SqlText(enddate.TextDate) + "')");
             ZenriRia.DistributionSystem.Reports.Sales.FrmShowTotallSupplierDetailOverProd frs = new ZenriRia.DistributionSystem.Reports.Sales.FrmShowTotallSupplierDetailOverProd();
             // GetValue reads the current row, so a row must be selected before the menu is used.
-            frs.SupplierID = gridProd.GetValue("DetailAccCode").ToString();
+            object supplierValue = gridProd.GetValue("DetailAccCode");
+            if (supplierValue == null) return;
+            frs.SupplierID = supplierValue.ToString();
             frs.EndDate = enddate.TextDate;
             frs.StartDate = startdate.TextDate;
             frs.FinanceYear = year;
@@ -252,7 +254,9 @@ FROM GoodRecDlvV G
             string year = enddate.TextDate.Substring(0, 4);
             string date = Utility.ReturnStrFromSql("select dbo.dton('" + SqlText(enddate.TextDate) + "')");
             ZenriRia.DistributionSystem.Reports.Sales.FrmShowTotallSupplierDetailOverInvCode frs = new ZenriRia.DistributionSystem.Reports.Sales.FrmShowTotallSupplierDetailOverInvCode();
-            frs.SupplierID = gridProd.GetValue("DetailAccCode").ToString();
+            object supplierValue = gridProd.GetValue("DetailAccCode");
+            if (supplierValue == null) return;
+            frs.SupplierID = supplierValue.ToString();
             frs.EndDate = enddate.TextDate;
             frs.StartDate = startdate.TextDate;
             frs.FinanceYear = year;
