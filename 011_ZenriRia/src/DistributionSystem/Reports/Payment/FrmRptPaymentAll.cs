@@ -217,7 +217,7 @@ FROM            RecPay AS R INNER JOIN
             if (gridCheque.DataSource == null)
                 return;
             // Summary, group and other non-record rows do not trigger a history load.
-            if (gridCheque.CurrentRow.RowType != RowType.Record) return;
+            if (gridCheque.CurrentRow == null || gridCheque.CurrentRow.RowType != RowType.Record) return;
             // The history is matched on cheque number plus account only, with no date or status
             // filter. Every status row of that cheque is therefore shown.
             gridChequeDetail.DataSource = Utility.DataAdapter(@"
@@ -331,9 +331,9 @@ FROM            RecPay AS R INNER JOIN
         {
             string devideCodes = "";
             string cmdstr;
-            // Only an unchecked row adds its DevID. Checking a row falls through to the devid 2
+            // Only a checked row adds its DevID. Unchecking a row falls through to the devid 2
             // default.
-            if (e.CheckState == RowCheckState.Unchecked)
+            if (e.CheckState == RowCheckState.Checked)
             {
                 if (e.Row != null)
                 {
