@@ -71,6 +71,14 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 			return value == null ? "" : value.Replace("'", "''");
 		}
 
+		/// <summary>
+		/// Limits FactV rows to the warehouses this user may see, as the main query does.
+		/// </summary>
+		private static string AllowedInvFilter()
+		{
+			return string.Concat(" and (f.invcode in (SELECT distinct I_UserTypeInvAllow.InvCode\r\nFROM            Z_UserSys INNER JOIN\r\n                         I_UserTypeInvAllow ON Z_UserSys.SysCode = I_UserTypeInvAllow.SysCode AND Z_UserSys.UserTypeCode = I_UserTypeInvAllow.UserTypeCode\r\nWHERE(Z_UserSys.UserCode =", JMPUB.Pub1.MyUserCode, ")  AND (I_UserTypeInvAllow.AllowFlag = 1)))");
+		}
+
 		private void btnOk_Click(object sender, EventArgs e)
 		{
 			string str = "";
@@ -450,7 +458,7 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 		{
 			// Net quantity and value per warehouse, customer (DetailCode1) and product, with
 			// returns negated as in the main query.
-			var dataTable = Utility.DataAdapter(string.Concat(new string[] { "select tt.InvCode,g.InvName,DetailCode1,DetailDesc1,Amount,Price,RetAmount,RetPrice\r\n,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from \r\n(\r\nselect f.InvCode,f.DetailCode1,f.DetailDesc1,\r\nsum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\nsum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\nsum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\nsum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice\r\n from FactV f  where TypeNo in (12,13) and f.StrDate between '", SqlText(this.startdate.TextDate), "' and '", SqlText(this.enddate.TextDate), "' and f.goodcode='", SqlText(goodcode), "'\r\n group by f.InvCode,f.DetailCode1,f.DetailDesc1) tt inner join Inventory g on g.InvCode=tt.InvCode" }));
+			var dataTable = Utility.DataAdapter(string.Concat(new string[] { "select tt.InvCode,g.InvName,DetailCode1,DetailDesc1,Amount,Price,RetAmount,RetPrice\r\n,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from \r\n(\r\nselect f.InvCode,f.DetailCode1,f.DetailDesc1,\r\nsum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\nsum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\nsum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\nsum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice\r\n from FactV f  where TypeNo in (12,13) and f.StrDate between '", SqlText(this.startdate.TextDate), "' and '", SqlText(this.enddate.TextDate), "' and f.goodcode='", SqlText(goodcode), "'", AllowedInvFilter(), "\r\n group by f.InvCode,f.DetailCode1,f.DetailDesc1) tt inner join Inventory g on g.InvCode=tt.InvCode" }));
 			// Sorted by net value, highest first. The distribution center grid keeps the order the
 			// query returns.
 			var view = new DataView(dataTable)
@@ -462,14 +470,14 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 
 		private void LoadDS(string goodcode)
 		{
-			var dataTable = Utility.DataAdapter(string.Concat(new string[] { "select tt.InvCode,g.InvName,Amount,Price,RetAmount,RetPrice\r\n,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from \r\n(\r\nselect f.InvCode,\r\nsum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\nsum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\nsum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\nsum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice\r\n from FactV f  where TypeNo in (12,13) and f.StrDate between '", SqlText(this.startdate.TextDate), "' and '", SqlText(this.enddate.TextDate), "' and f.goodcode='", SqlText(goodcode), "'\r\n group by f.InvCode) tt inner join Inventory g on g.InvCode=tt.InvCode" }));
+			var dataTable = Utility.DataAdapter(string.Concat(new string[] { "select tt.InvCode,g.InvName,Amount,Price,RetAmount,RetPrice\r\n,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from \r\n(\r\nselect f.InvCode,\r\nsum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\nsum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\nsum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\nsum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice\r\n from FactV f  where TypeNo in (12,13) and f.StrDate between '", SqlText(this.startdate.TextDate), "' and '", SqlText(this.enddate.TextDate), "' and f.goodcode='", SqlText(goodcode), "'", AllowedInvFilter(), "\r\n group by f.InvCode) tt inner join Inventory g on g.InvCode=tt.InvCode" }));
 			this.gridDS.DataSource = dataTable;
 		}
 
 		private void LoadVisitor(string goodcode)
 		{
 			// Same totals as the customer view, split by DetailCode2 instead of DetailCode1.
-			var dataTable = Utility.DataAdapter(string.Concat(new string[] { "select tt.InvCode,g.InvName,DetailCode2,DetailDesc2,Amount,Price,RetAmount,RetPrice\r\n,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from \r\n(select f.InvCode,f.DetailCode2,f.DetailDesc2,\r\nsum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\nsum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\nsum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\nsum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice\r\n from FactV f  where TypeNo in (12,13) and f.StrDate between '", SqlText(this.startdate.TextDate), "' and '", SqlText(this.enddate.TextDate), "' and f.goodcode='", SqlText(goodcode), "'\r\n group by f.InvCode,f.DetailCode2,f.DetailDesc2) tt inner join Inventory g on g.InvCode=tt.InvCode" }));
+			var dataTable = Utility.DataAdapter(string.Concat(new string[] { "select tt.InvCode,g.InvName,DetailCode2,DetailDesc2,Amount,Price,RetAmount,RetPrice\r\n,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice from \r\n(select f.InvCode,f.DetailCode2,f.DetailDesc2,\r\nsum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\nsum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\nsum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\nsum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) RetPrice\r\n from FactV f  where TypeNo in (12,13) and f.StrDate between '", SqlText(this.startdate.TextDate), "' and '", SqlText(this.enddate.TextDate), "' and f.goodcode='", SqlText(goodcode), "'", AllowedInvFilter(), "\r\n group by f.InvCode,f.DetailCode2,f.DetailDesc2) tt inner join Inventory g on g.InvCode=tt.InvCode" }));
 			var view = new DataView(dataTable)
 			{
 				Sort = "SumPrice desc"
