@@ -73,7 +73,7 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
                     }
                 }
 
-                if (e.Row.Cells["RetPer"].Value != null)
+                if (e.Row.Cells["RetPer"].Value != null && e.Row.Cells["RetPer"].Value != DBNull.Value)
                 {
                     if (float.Parse(e.Row.Cells["RetPer"].Value.ToString().Trim()) >= 10)
                     {
@@ -263,8 +263,8 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 declare @Sales decimal=0;declare @Ret decimal=0;declare @Sum decimal=0;declare @SumV decimal=0;
 declare @SalesCount bigint=0;declare @RetCount bigint=0;
 select 
-@SalesCount=isnull(count(distinct case TypeNo  when 12 then  FactNo else 0 end) ,0) ,
-@RetCount=isnull(count(distinct case TypeNo  when 13 then  FactNo else 0 end) ,0),
+@SalesCount=isnull(count(distinct case TypeNo  when 12 then  FactNo end) ,0) ,
+@RetCount=isnull(count(distinct case TypeNo  when 13 then  FactNo end) ,0),
 @Sales=isnull(sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) ,0) ,
 @Ret=isnull(sum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) ,0),
 @Sum=isnull(sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) ,0)
@@ -276,15 +276,15 @@ FROM            RecPay AS R INNER JOIN
 						 where BaseTypeno=12   and  StrReceiveDate between '" + startDateText + @"' and '" + endDateText + @"'),0)
 select tt.StrDate,CountFact,CountFactRet,Amount,Price,RetAmount,RetPrice
 ,(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice,
-CountFact*100/@SalesCount SCountPer,CountFactRet*100/@RetCount RetCountPer,
-round(Price*100/@Sales,2) SalePer,round(RetPrice*100/nullif(@Ret,0),2) RetPer
-,round((Price+RetPrice)*100/@Sum,2) SumPer
+isnull(CountFact*100/nullif(@SalesCount,0),0) SCountPer,isnull(CountFactRet*100/nullif(@RetCount,0),0) RetCountPer,
+isnull(round(Price*100/nullif(@Sales,0),2),0) SalePer,round(RetPrice*100/nullif(@Ret,0),2) RetPer
+,isnull(round((Price+RetPrice)*100/nullif(@Sum,0),2),0) SumPer
 ,isnull(vv.rowPrice,0)VPrice,isnull(round(vv.rowPrice*100/@SumV,2),0) VPricePer
 ,isnull(round(isnull(vv.rowPrice,0)*100/nullif((Price+RetPrice),0),2),0) Z
  from 
 (select f.StrDate,
-count(distinct case TypeNo  when 12 then  FactNo else 0 end) CountFact,
-count(distinct case TypeNo  when 13 then  FactNo else 0 end) CountFactRet,
+count(distinct case TypeNo  when 12 then  FactNo end) CountFact,
+count(distinct case TypeNo  when 13 then  FactNo end) CountFactRet,
 sum(case TypeNo  when 12 then f.Amount else 0 end) Amount,
 sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,
 sum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,
