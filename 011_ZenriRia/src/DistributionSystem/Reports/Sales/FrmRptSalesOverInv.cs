@@ -96,8 +96,8 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 "declare @Sales decimal=0;declare @Ret decimal=0;declare @Sum decimal=0;declare @SumV decimal=0;\r\n" +
 "declare @SalesCount bigint=0;declare @RetCount bigint=0;\r\n" +
 "select \r\n" +
-"@SalesCount=isnull(count(distinct case TypeNo  when 12 then  FactNo else 0 end) ,0) ,\r\n" +
-"@RetCount=isnull(count(distinct case TypeNo  when 13 then  FactNo else 0 end) ,0),\r\n" +
+"@SalesCount=isnull(count(distinct case TypeNo  when 12 then  FactNo end) ,0) ,\r\n" +
+"@RetCount=isnull(count(distinct case TypeNo  when 13 then  FactNo end) ,0),\r\n" +
 "@Sales=isnull(sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) ,0) ,\r\n" +
 "@Ret=isnull(sum(case TypeNo  when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) ,0),\r\n" +
 "@Sum=isnull(sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent when 13 then (f.Amount*f.fee+f.AddPercent-f.RedPercent)*-1 else 0 end) ,0)\r\n" +
@@ -111,15 +111,15 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 "\t\t\t\t\t\t where BaseTypeno=12  and  StrReceiveDate between '" + SqlText(startdate.TextDate) + "' and '" + SqlText(enddate.TextDate) + "'),0)\r\n" +
 "select tt.InvCode,g.InvName,CountFact,CountFactRet,Amount,Price,RetAmount,RetPrice\r\n" +
 ",(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice,\r\n" +
-"CountFact*100/@SalesCount SCountPer,CountFactRet*100/@RetCount RetCountPer,\r\n" +
+"isnull(CountFact*100/nullif(@SalesCount,0),0) SCountPer,isnull(CountFactRet*100/nullif(@RetCount,0),0) RetCountPer,\r\n" +
 "isnull(round(Price*100/nullif(@Sales,0),2),0) SalePer,isnull(round(RetPrice*100/nullif(@Ret,0),2),0) RetPer\r\n" +
 ",round((Price+RetPrice)*100/@Sum,2) SumPer\r\n" +
 ",isnull(vv.rowPrice,0)VPrice,isnull(round(vv.rowPrice*100/@SumV,2),0) VPricePer\r\n" +
 ",isnull(round((isnull(vv.rowPrice,0)*100)/nullif((Price+RetPrice),0),2),0) Z\r\n" +
 " from \r\n" +
 "(select f.InvCode,\r\n" +
-"count(distinct case TypeNo  when 12 then  FactNo else 0 end) CountFact,\r\n" +
-"count(distinct case TypeNo  when 13 then  FactNo else 0 end) CountFactRet,\r\n" +
+"count(distinct case TypeNo  when 12 then  FactNo end) CountFact,\r\n" +
+"count(distinct case TypeNo  when 13 then  FactNo end) CountFactRet,\r\n" +
 "sum(case TypeNo  when 12 then f.Amount else 0 end) Amount,\r\n" +
 "sum(case TypeNo  when 12 then f.Amount*f.fee+f.AddPercent-f.RedPercent else 0 end) Price,\r\n" +
 "sum(case TypeNo  when 13 then f.Amount*-1 else 0 end) RetAmount,\r\n" +
