@@ -10,6 +10,7 @@ namespace ZenriRia.DistributionSystem.Reports.Stock
     public class FrmRptStockQty : Form
     {
         private DataView dvprod;
+        private string loadedInvCode;
         private Telerik.WinControls.UI.RadGroupBox radGroupBox2;
         private Telerik.WinControls.UI.RadGroupBox radGroupBox1;
         private GridEX gridInv;
@@ -78,6 +79,7 @@ namespace ZenriRia.DistributionSystem.Reports.Stock
             // loading.
             dvprod = new DataView(dt);
             gridProd.DataSource = dvprod;
+            loadedInvCode = invcode;
             Cursor.Current = Cursors.Default;
         }
 
@@ -88,13 +90,13 @@ namespace ZenriRia.DistributionSystem.Reports.Stock
             if (e.Column.DataMember == "BlockAmount")
             {
                 // The blocked-detail window opens only when something is actually blocked. InvCode
-                // comes from the warehouse row that is current now.
+                // comes from the warehouse whose goods are currently loaded.
                 if (Decimal.Parse( gridProd.GetValue("BlockAmount").ToString()) > 0)
                 {
                     var myfrm = new FrmShowBlockQty
                         {
                             GoodCode = gridProd.GetValue("GoodCode").ToString(),
-                            InvCode = gridInv.GetValue("InvCode").ToString()
+                            InvCode = loadedInvCode
                         };
                     myfrm.ShowDialog();
                 }
