@@ -60,7 +60,7 @@ FROM dbo.GoodRecDlv G
 	inner join GoodRDType t on t.RDType = h.RDType AND H.TypeNo = t.RecDlvType
 	inner join Good gg on gg.GoodCode=g.GoodCode
 WHERE H.FinancYear = @FinancYear 
-      AND H.RDDate <= @TDate  and h.invcode='" + SqlLiteral(_stockid) + "' and g.GoodCode='" + SqlLiteral(_prodid) + "'"??"");
+      AND H.RDDate <= @TDate  and h.invcode='" + SqlLiteral(_stockid) + "' and g.GoodCode='" + SqlLiteral(_prodid) + "' order by H.RDDate, H.idRD"??"");
 
             if (dt.Rows.Count > 0)
             {
@@ -95,7 +95,8 @@ FROM dbo.GoodRecDlv G
 	inner join Good gg on gg.GoodCode=g.GoodCode
 WHERE H.FinancYear = @FinancYear 
       AND H.RDDate <= @TDate  and h.invcode='" + SqlLiteral(_stockid) + "' and g.GoodCode='" + SqlLiteral(_prodid) + @"'
-group by G.GoodCode,gg.GoodName, h.strdate,t.RecDlvType,t.RecDlvTypeDsc");
+group by G.GoodCode,gg.GoodName, h.strdate,t.RecDlvType,t.RecDlvTypeDsc
+order by min(H.RDDate), h.strdate, t.RecDlvType");
 
             if (dt.Rows.Count > 0)
             {
