@@ -53,11 +53,12 @@ namespace ZenriRia.DistributionSystem.Reports.Stock
             // rather than InvCode, so it is subtracted from the warehouse it left. Then it sums
             // every movement type into its own Stock/Price column pair. The factor (-2 * RDType +
             // 3) turns RDType 1 into +1 and RDType 2 into -1. For example, 10 units with RDType 1
-            // and 4 units with RDType 2 give a Stock of 6. The financial year is fixed in the
-            // batch text, and both parts of the batch filter on it and on dates up to @TDate.
+            // and 4 units with RDType 2 give a Stock of 6. The financial year is taken from the
+            // first four characters of enddate, and both parts of the batch filter on it and on
+            // dates up to @TDate.
             // Every interpolated value goes through EscapeSql, so a quote in a code cannot end the
             // SQL literal early.
-            gridBasket.DataSource = Utility.DataAdapter(@"declare @FinancYear char(5) = '1394',  @TDate int = (select dbo.Dton('" +
+            gridBasket.DataSource = Utility.DataAdapter(@"declare @FinancYear char(5) = left('" + EscapeSql(enddate) + @"', 4),  @TDate int = (select dbo.Dton('" +
                                                         EscapeSql(enddate) +
                                                         @"'))
 
