@@ -77,6 +77,8 @@ namespace ZenriRia.DistributionSystem.Sales
                 else
                     strWhere += " and 1=0";
             }
+            if (ucDS.ID != "-1")
+                strWhere += " and f.InvCode=@InvCode";
             if (ucVisitor.ID != "-1")
             {
                 long visitorCode;
@@ -97,11 +99,11 @@ namespace ZenriRia.DistributionSystem.Sales
 			// radButton3_Click and radMenuItem8_Click read FactNo, FinancYear, InvCode, InvName,
 			// DetailCode1/2 and DetailDesc1/2 from the grid row, so keep them in this select list.
 			// Both date bounds are inclusive.
-			gridBasket.DataSource = Utility.DataAdapter(@"select distinct f.FactNo,f.StrDate,f.InvCode,v.InvName,f.DetailCode1,f.DetailDesc1,f.DetailCode2,f.DetailDesc2
+			gridBasket.DataSource = Utility.ExecuteDataset(Utility.cnn, CommandType.Text, @"select distinct f.FactNo,f.StrDate,f.InvCode,v.InvName,f.DetailCode1,f.DetailDesc1,f.DetailCode2,f.DetailDesc2
 ,f.AddTotal Tax,f.RedTotal Dis,f.FactPrice Total,f.GoodTotal,f.TempDocNo,f.FinancYear
  from FactV f inner join Inventory v on f.InvCode=v.InvCode
 where f.TypeNo=12 and 
-f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLiteral(enddate.TextDate) + "' " + strWhere);
+f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLiteral(enddate.TextDate) + "' " + strWhere, new SqlParameter("@InvCode", ucDS.ID.Trim())).Tables[0];
 
 
 		}
@@ -143,6 +145,8 @@ f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLite
 		/// </summary>
 		private void radButton3_Click(object sender, System.EventArgs e)
 		{
+			if (gridBasket.CurrentRow == null || gridBasket.GetValue("FactNo") == null)
+				return;
 			FrmShowFactDetail frm=new FrmShowFactDetail();
 			frm.orderid=int.Parse(gridBasket.GetValue("FactNo").ToString());
             frm.FinanceYear = gridBasket.GetValue("FinancYear").ToString();
