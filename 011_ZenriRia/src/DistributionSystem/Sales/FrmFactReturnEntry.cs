@@ -123,8 +123,8 @@ namespace ZenriRia.DistributionSystem.Sales
                 }
 
             }
-            // When any row is over its limit, the basket and free-goods grids keep their previous
-            // contents and only the message is shown.
+            // When any row is over its limit, the working tables are emptied and the message is
+            // shown.
             if (a == false)
             {
                 gridBasket.DataSource = dtprod;
@@ -165,8 +165,8 @@ namespace ZenriRia.DistributionSystem.Sales
                     // remaining 2 and the carry drops to 0.
                     for (int x = 0; x < dtprodpro.Rows.Count; x++)
                     {
-                        // When ProQty equals Amount, the row takes its full ProQty. It only
-                        // records its GoodCode in str and leaves the carried amount as it is.
+                        // When ProQty equals Amount, the row takes its full ProQty. It records its
+                        // GoodCode in str and clears the carried amount when a new good starts.
                         if (decimal.Parse(dtprodpro.Rows[x]["ProQty"].ToString()) == decimal.Parse(dtprodpro.Rows[x]["Amount"].ToString()))
                         {
                             System.Data.DataRow r = dtprodproreturn.NewRow();
@@ -178,6 +178,10 @@ namespace ZenriRia.DistributionSystem.Sales
                             r["ProAmount"] = dtprodpro.Rows[x]["ProAmount"].ToString();
                             r["ProQty"] = dtprodpro.Rows[x]["ProQty"].ToString();
                             dtprodproreturn.Rows.Add(r);
+                            if (str != dtprodpro.Rows[x]["GoodCode"].ToString())
+                            {
+                                promotion = 0;
+                            }
                             str = dtprodpro.Rows[x]["GoodCode"].ToString();
                         }
                         else
@@ -235,6 +239,9 @@ namespace ZenriRia.DistributionSystem.Sales
             }
             else
             {
+                dtRet.Clear();
+                dtprod.Clear();
+                dtprodproreturn.Rows.Clear();
                 System.Windows.Forms.MessageBox.Show("تعداد برگشتی نباید از تعداد قابل برگشت بیشتر باشد");
             }
 
@@ -252,7 +259,19 @@ namespace ZenriRia.DistributionSystem.Sales
                 {
                     for (int x = 0; x < gridFactProhabit.RowCount; x++)
                     {
-                        if (gridFactProd.GetRow(i).Cells["GoodCode"].Value.ToString() == gridFactProhabit.GetRow(x).Cells["GoodCode"].Value.ToString() && (int)gridFactProd.GetRow(i).Cells["RetQty"].Value > 0)
+                        if (gridFactProd.GetRow(i).Cells["GoodCode"].Value.ToString() == gridFactProhabit.GetRow(x).Cells["GoodCode"].Value.ToString() && int.Parse(gridFactProd.GetRow(i).Cells["RetQty"].Value.ToString() == "" ? "0" : gridFactProd.GetRow(i).Cells["RetQty"].Value.ToString()) > 0)
+                        {
+                            System.Windows.Forms.MessageBox.Show("کالای ممنوع برای مرجوعی موجود می باشد لطفا کالاهای ممنوع مشاهده و از لیست مرجوعی ها حدف گردد. ");
+                            radCollapsiblePanel2.Expand();
+                            return;
+                        }
+                    }
+                }
+                for (int i = 0; i < dtprod.Rows.Count; i++)
+                {
+                    for (int x = 0; x < gridFactProhabit.RowCount; x++)
+                    {
+                        if (dtprod.Rows[i]["GoodCode"].ToString() == gridFactProhabit.GetRow(x).Cells["GoodCode"].Value.ToString())
                         {
                             System.Windows.Forms.MessageBox.Show("کالای ممنوع برای مرجوعی موجود می باشد لطفا کالاهای ممنوع مشاهده و از لیست مرجوعی ها حدف گردد. ");
                             radCollapsiblePanel2.Expand();
@@ -264,7 +283,7 @@ namespace ZenriRia.DistributionSystem.Sales
             // The confirmation window gets the tables built by the last check, so quantities
             // edited after the check are not reflected. The entry form closes only if the
             // confirmation window reports ok.
-            if (dtRet != null)
+            if (factno != null)
             {
                 FrmConfirmFactReturn f = new FrmConfirmFactReturn();
                 f.DtProd = dtprod;
