@@ -466,6 +466,7 @@ where t2.TypeNo=1805 and t2.TypeMode = 1 and t1.TGCode not in (4,9)");
                             oo.dtprize = dtprize;
                             oo.dt = dt2;
                             oo.ShowDialog();
+                            dtprize.Clear();
 
                             // prizedetailid holds the IDs the user kept in the picker. They are
                             // added next to the automatic type 1 IDs.
