@@ -160,6 +160,8 @@ WHERE t1.TypeNo=1805  and (t1.invcode in (select invcode from @inv )) and StrDat
         /// </summary>
         private void radButton4_Click(object sender, EventArgs e)
         {
+            if (gridBasket.CurrentRow == null || gridBasket.CurrentRow.RowType != Janus.Windows.GridEX.RowType.Record)
+                return;
             FrmOrderTempEntry frm = new FrmOrderTempEntry();
             frm.showtype = 2;
             frm.orderid = int.Parse(gridBasket.GetValue("idGRDB").ToString());
@@ -197,6 +199,8 @@ WHERE t1.TypeNo=1805  and (t1.invcode in (select invcode from @inv )) and StrDat
 
         private void radMenuItem4_Click(object sender, EventArgs e)
         {
+            if (gridBasket.CurrentRow == null || gridBasket.CurrentRow.RowType != Janus.Windows.GridEX.RowType.Record)
+                return;
             DialogResult res = MessageBox.Show("آیا برای حذف درخواست انتخابی مطمئن هستید؟", "سوال", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign);
             if (res == DialogResult.No)
             {
