@@ -34,7 +34,7 @@ namespace ZenriRia.DistributionSystem.Sales
             // StatusDesc is filled only for StatusID 1 and 2, otherwise it is empty. StartDate and
             // EndDate are compared with the date text as strings, so the ordering matches date
             // order only while both share one fixed-width form, such as 1394/03/06.
-            dt = Utility.DataAdapter(@"SELECT      p.GoodCode, p.StartDate, p.EndDate, p.StatusID, p.UserLog, p.TimeLog, p.DateLog, p.UserCancelLog, p.TimeCancelLog, p.DateCancelLog, p.PCode, p.PGroupID, g.PGroupName, t.DetailAccDesc, 
+            dt = Utility.ExecuteDataset(Utility.cnn, CommandType.Text, @"SELECT      p.GoodCode, p.StartDate, p.EndDate, p.StatusID, p.UserLog, p.TimeLog, p.DateLog, p.UserCancelLog, p.TimeCancelLog, p.DateCancelLog, p.PCode, p.PGroupID, g.PGroupName, t.DetailAccDesc, 
                          gg.CatCode, gg.GoodName,gg.GName, z1.UserName, z2.UserName AS UserCancelName,p.Description,
 (case  p.StatusID when 1 then N'فعال' when 2 then N'باطل' else '' end)StatusDesc
 FROM            S_ProhibitGoodRet AS p INNER JOIN
@@ -45,7 +45,7 @@ FROM            S_ProhibitGoodRet AS p INNER JOIN
                          Z_Users AS z1 ON p.UserLog = z1.UserCode LEFT OUTER JOIN
                          Z_Users AS z2 ON p.UserCancelLog = z2.UserCode
 WHERE        (gg.CatCode = 11) and
- (('" + sDate + "' between StartDate and EndDate) or ('" + eDate + @"' between StartDate and EndDate))
+ (('" + sDate + "' between StartDate and EndDate) or ('" + eDate + @"' between StartDate and EndDate) or (StartDate between @SDate and @EDate))
             union all
             SELECT      p.GoodCode, p.StartDate, p.EndDate, p.StatusID, p.UserLog, p.TimeLog, p.DateLog, p.UserCancelLog, p.TimeCancelLog, p.DateCancelLog, p.PCode, p.PGroupID, g.PGroupName, t.InvName DetailAccDesc, 
                          gg.CatCode, gg.GoodName,gg.GName, z1.UserName, z2.UserName AS UserCancelName,p.Description,
@@ -57,7 +57,7 @@ FROM            S_ProhibitGoodRet AS p INNER JOIN
                          Z_Users AS z1 ON p.UserLog = z1.UserCode LEFT OUTER JOIN
                          Z_Users AS z2 ON p.UserCancelLog = z2.UserCode
 WHERE        (gg.CatCode = 11) and
- (('" + sDate + "' between StartDate and EndDate) or ('" + eDate + @"' between StartDate and EndDate))
+ (('" + sDate + "' between StartDate and EndDate) or ('" + eDate + @"' between StartDate and EndDate) or (StartDate between @SDate and @EDate))
              union all
             SELECT      p.GoodCode, p.StartDate, p.EndDate, p.StatusID, p.UserLog, p.TimeLog, p.DateLog, p.UserCancelLog, p.TimeCancelLog, p.DateCancelLog, p.PCode, p.PGroupID, g.PGroupName, p.PGroupDesc DetailAccDesc, 
                          gg.CatCode, gg.GoodName,gg.GName, z1.UserName, z2.UserName AS UserCancelName,p.Description,
@@ -68,7 +68,7 @@ FROM            S_ProhibitGoodRet AS p  INNER JOIN
                          Z_Users AS z1 ON p.UserLog = z1.UserCode LEFT OUTER JOIN
                          Z_Users AS z2 ON p.UserCancelLog = z2.UserCode
 WHERE        (gg.CatCode = 11) and (p.PGroupID=6) and
- (('" + sDate + "' between StartDate and EndDate) or ('" + eDate + "' between StartDate and EndDate))");
+ (('" + sDate + "' between StartDate and EndDate) or ('" + eDate + "' between StartDate and EndDate) or (StartDate between @SDate and @EDate))", new SqlParameter("@SDate", startdate.TextDate ?? ""), new SqlParameter("@EDate", enddate.TextDate ?? "")).Tables[0];
             // Each load replaces the grid's whole data source, so the current row and any grid
             // filter now apply to the new table.
             gridProd.DataSource = dt;
