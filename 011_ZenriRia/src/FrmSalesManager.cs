@@ -1313,8 +1313,8 @@ BaseDate between " + DateConvert.DtoN(jalnetixCalendar1.TextDate) + " and " + Da
                                     gridOkOrder.CurrentRow.Cells["ErrorDesc"].Value = LoadOrderOKEtebarWithOrderId(
                                     gridOkOrder.GetValue("idGRDB").ToString(), gridOkOrder.GetValue("BaseDate").ToString(), gridOkOrder.CurrentRow.RowIndex, gridOkOrder.RootTable.Columns["ErrorDesc"].Index);                             
                                     //اگر تسویه نقدی باشد و دارای تخلف نباشد باید بدون بررسی راستی آزمایی جدید فاکتور صادر شود
-                                    if (((object)gridOkOrder.GetValue("TGCode") != null ? (short)gridOkOrder.GetValue("TGCode") : 1) != 115
-                                        && ((object)gridOkOrder.GetValue("TGCode") != null ? (short)gridOkOrder.GetValue("TGCode") : 1) != 116)
+                                    if ((gridOkOrder.GetValue("TGCode") is short ? (short)gridOkOrder.GetValue("TGCode") : 1) != 115
+                                        && (gridOkOrder.GetValue("TGCode") is short ? (short)gridOkOrder.GetValue("TGCode") : 1) != 116)
                                     {
                                         if (!JMPUB.Pub1.objConnect.DeveloperFlag
                                             && !((bool)gridOkOrder.GetValue("Desc3")) &&
@@ -1332,7 +1332,7 @@ BaseDate between " + DateConvert.DtoN(jalnetixCalendar1.TextDate) + " and " + Da
                                         MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign) != DialogResult.No)
                                     {
                                         #region بروزر سانی و پرداخت جوایز
-                                        string sSql = " Update  GRDBHeader Set TGCode = " +((object)gridOkOrder.GetValue("TGCode") != null ? (short)gridOkOrder.GetValue("TGCode") : 1)
+                                        string sSql = " Update  GRDBHeader Set TGCode = " +(gridOkOrder.GetValue("TGCode") is short ? (short)gridOkOrder.GetValue("TGCode") : 1)
                                                       + " where idGRDB = " + gridOkOrder.GetValue("idGRDB");
                                         int _Counts = Utility.ExecuteNonQuery(Utility.cnn, CommandType.Text, sSql);
                                         var dtprize = new DataTable();
@@ -1400,6 +1400,7 @@ BaseDate between " + DateConvert.DtoN(jalnetixCalendar1.TextDate) + " and " + Da
                                                 if (!f.DialogStatus)
                                                 {
                                                     Cursor = Cursors.Default;
+                                                    radMenu2.Enabled = true;
                                                     return;
                                                 }
                                                 prizes.Clear();
@@ -1466,13 +1467,14 @@ BaseDate between " + DateConvert.DtoN(jalnetixCalendar1.TextDate) + " and " + Da
                                         catch (Exception exception)
                                         {
                                             MessageBox.Show(exception.Message);
+                                            continue;
                                         }
                                         #endregion
                                         if (int.Parse(_Parameters[6].Value.ToString()) == 0)
                                         {
                                             #region --------------------آپدیت بروزرسانی----------
                                             sSql = " Update  GRDBHeader Set Desc3 =" + ((bool)gridOkOrder.GetValue("Desc3") ? @"'1'" : "'1'")
-                                                            + @", TGCode = " + ((object)gridOkOrder.GetValue("TGCode") != null ? (short)gridOkOrder.GetValue("TGCode") : 1)
+                                                            + @", TGCode = " + (gridOkOrder.GetValue("TGCode") is short ? (short)gridOkOrder.GetValue("TGCode") : 1)
                                                             + @" where idGRDB = " + gridOkOrder.GetValue("idGRDB");
                                             _Counts = Utility.ExecuteNonQuery(Utility.cnn, CommandType.Text, sSql);
                                             #endregion
