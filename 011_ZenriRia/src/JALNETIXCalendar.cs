@@ -271,7 +271,8 @@ namespace ZenriRia
         /// </summary>
         private void DoingDown()
         {
-            if (temptxt != null)
+            int parsed;
+            if (temptxt != null && int.TryParse(temptxt.Text, out parsed))
             {
                 switch (temptxt.Name)
                 {
@@ -305,7 +306,12 @@ namespace ZenriRia
                         {
                             int year = int.Parse(temptxt.Text);
                             year = year - 1;
+                            maxDay = pc.GetDaysInMonth(year, PersianMonth);
                             temptxt.Text = year.ToString();
+                            if (int.Parse(txtDay.Text) > maxDay)
+                            {
+                                txtDay.Text = maxDay.ToString();
+                            }
                         }
                         break;
                     default:
@@ -397,6 +403,8 @@ namespace ZenriRia
         /// </summary>
         private void DoingUP()
         {
+            int parsed;
+            if (temptxt != null && !int.TryParse(temptxt.Text, out parsed)) return;
             if (temptxt != null)
             {
                 switch (temptxt.Name)
@@ -430,7 +438,12 @@ namespace ZenriRia
                         {
                             int year = int.Parse(temptxt.Text);
                             year = year + 1;
+                            maxDay = pc.GetDaysInMonth(year, PersianMonth);
                             temptxt.Text = year.ToString();
+                            if (int.Parse(txtDay.Text) > maxDay)
+                            {
+                                txtDay.Text = maxDay.ToString();
+                            }
                         }
                         break;
                     default:
@@ -588,6 +601,11 @@ namespace ZenriRia
                         }
                         else
                         {
+                            maxDay = pc.GetDaysInMonth(int.Parse(txtYear.Text), int.Parse(txtMonth.Text));
+                            if (int.Parse(txtDay.Text) > maxDay)
+                            {
+                                txtDay.Text = maxDay.ToString();
+                            }
                             txtDay.Focus();
                             SetDateTime();
                         }
@@ -597,7 +615,8 @@ namespace ZenriRia
                 {
                     if (txtDay.Text.Length == 2)
                     {
-                        // The check uses maxDay from the month shown before this edit.
+                        // The check uses maxDay for the month now in the month field.
+                        maxDay = pc.GetDaysInMonth(int.Parse(txtYear.Text), int.Parse(txtMonth.Text));
                         if ((int.Parse(txtDay.Text) > maxDay) || (int.Parse(txtDay.Text) < 1))
                         {
                             System.Windows.Forms.MessageBox.Show("روز وارد شده معتبر نمی باشد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error);
