@@ -316,7 +316,7 @@ public class JMLoader
         if (!(JMPUB.Pub1.SystemID > 0))
         {
             strDllCheckedforpermition = JMPUB.Pub1.objConnect.SysDetect(Application.ProductName).ToString();
-            JMPUB.Pub1.mvarSystemCode = short.Parse( strDllCheckedforpermition.Substring(Strings.InStr(1, strDllCheckedforpermition, "=", Microsoft.VisualBasic.CompareMethod.Binary) + 1).ToString());
+            JMPUB.Pub1.mvarSystemCode = short.Parse( strDllCheckedforpermition.Substring(Strings.InStr(1, strDllCheckedforpermition, "=", Microsoft.VisualBasic.CompareMethod.Binary)).ToString());
 			JMPUB.Pub1.SystemID = JMPUB.Pub1.mvarSystemCode;
 
         }
