@@ -157,13 +157,13 @@ namespace ZenriRia
                 dt = Utility.DataAdapter("SELECT        I_UserTypeInvAllow.InvCode, Inventory.InvName\r\nFROM            Z_UserSys INNER JOIN\r\n                         I_UserTypeInvAllow ON Z_UserSys.SysCode = I_UserTypeInvAllow.SysCode AND Z_UserSys.UserTypeCode = I_UserTypeInvAllow.UserTypeCode INNER JOIN\r\n                         Inventory ON I_UserTypeInvAllow.InvCode = Inventory.InvCode\r\nWHERE        (Z_UserSys.UserCode =  " + Pub1.MyUserCode + ")   or('True' = '" + Pub1.objConnect.DeveloperFlag.ToString() + "')");
 
                 // When exactly one warehouse is allowed, it is filled in directly and the field is
-                // locked. This path writes the text boxes, not ID, so IDChange is not raised and
-                // ID keeps its previous value.
+                // locked. This path goes through the ID and Value setters, so IDChange is raised
+                // and ID holds the warehouse code.
                 if (dt.Rows.Count == 1) 
                 {
                    //如果只有一个仓库
-                    txtID.Text = dt.Rows[0]["InvCode"].ToString();
-                    txtValue.Text = dt.Rows[0]["InvName"].ToString();
+                    this.ID = dt.Rows[0]["InvCode"].ToString();
+                    this.Value = dt.Rows[0]["InvName"].ToString();
                     txtID.ReadOnly =true;
                     btnSelect.Enabled = false;
                   
@@ -388,9 +388,9 @@ namespace ZenriRia
 
         private void txtID_KeyPress(object sender, KeyPressEventArgs e)
         {
-            // Every character outside 0-9 is suppressed here, control characters included, so only
-            // digits reach the box through typing.
-            if (e.KeyChar < '0' || e.KeyChar > '9') e.Handled = true;
+            // Every character outside 0-9 is suppressed here except Backspace, so only digits
+            // reach the box through typing.
+            if ((e.KeyChar < '0' || e.KeyChar > '9') && e.KeyChar != '\b') e.Handled = true;
         }
 
         private void txtID_Leave(object sender, EventArgs e)
