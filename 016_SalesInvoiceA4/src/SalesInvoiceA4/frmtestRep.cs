@@ -130,15 +130,15 @@ namespace SalesInvoiceA4.SalesInvoiceA4
             }
 
             // If there is no '=' after the first character, the whole value is kept. Otherwise the
-            // result starts at the '=' itself.
-            TSN = TSN.Substring(TSN.IndexOf("=", 1) == -1 ? 0 : TSN.IndexOf("=", 0));
-            TDBName = TDBName.Substring(TDBName.IndexOf("=", 1) == -1 ? 0 : TDBName.IndexOf("=", 1));
-            TDSNName = TDSNName.Substring(TDSNName.IndexOf("=", 1) == -1 ? 0 : TDSNName.IndexOf("=", 1));
-            // Any non-empty ReportDirPath from the config is replaced by a fixed folder. An empty
+            // result starts just after the '='.
+            TSN = TSN.Substring(TSN.IndexOf("=", 1) == -1 ? 0 : TSN.IndexOf("=", 1) + 1);
+            TDBName = TDBName.Substring(TDBName.IndexOf("=", 1) == -1 ? 0 : TDBName.IndexOf("=", 1) + 1);
+            TDSNName = TDSNName.Substring(TDSNName.IndexOf("=", 1) == -1 ? 0 : TDSNName.IndexOf("=", 1) + 1);
+            // A non-empty ReportDirPath from the config is used, after any key prefix. An empty
             // one stays empty and falls back to the Reports folder below.
             if (TRepPath != "")
             {
-                TRepPath =  @"C:\Users\dranomex\Desktop\Dist\Reports\bin";
+                TRepPath = TRepPath.Substring(TRepPath.IndexOf("=", 1) == -1 ? 0 : TRepPath.IndexOf("=", 1) + 1);
             }
 
             if (TSyncSN != "")
@@ -191,6 +191,10 @@ namespace SalesInvoiceA4.SalesInvoiceA4
             // the same "\bin" tail is appended to TRepPath.
             Pub1.mvarrepPath = TRepPath == "" ? Path.Combine(currentpath, "Reports") + currentpath.Substring(ss) : TRepPath + currentpath.Substring(ss);
 
+            if (Pub1.MyCn2.State != ConnectionState.Closed)
+            {
+                Pub1.MyCn2.Close();
+            }
             Pub1.MyCn2.ConnectionTimeout = 500;
             Pub1.MyCn2.ConnectionString = m_strfootConnection;
             // MyCn2 is opened before MyCn. If this Open throws, MyCn stays unopened.
