@@ -149,6 +149,7 @@ Public Class frmBaseInfo
 
     Private Sub BTNDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTNDel.Click
         If UserAcR.IsDel = False Then Exit Sub
+        If LbName.SelectedValue Is Nothing Then Exit Sub
 
         ' The first two usage-type entries are protected by their position in the list, not by ID.
         ' A change in row order changes which entries are protected.
