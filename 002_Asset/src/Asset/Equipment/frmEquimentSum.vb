@@ -10,6 +10,7 @@ Imports AssetReports
 Namespace Asset.Equipment
 Public Class frmEquimentSum
     Private oper As New BaseClass.Operation
+    Private SumFailed As Boolean = False
 
     Const ColSel As String = "sel"
 
@@ -64,12 +65,12 @@ Public Class frmEquimentSum
     End Sub
 
     Private Sub btnExcel_Click(sender As Object, e As EventArgs) Handles BtnExcel.ItemClick
-        If dgvEquiment.RowCount = 1 Then
+        If dgvEquiment.RowCount = 0 Then
             MsgBox("! جدول اطلاعاتی خالی است ,نمی توان اطلاعاتی را خروجی گرفت,", MsgBoxStyle.Information, "توجه")
             Exit Sub
         End If
         Dim save As SaveFileDialog = New SaveFileDialog
-        save.Filter = "Excel files (*.xlsx)|*.xlsx"
+        save.Filter = "Excel files (*.xls)|*.xls"
         save.Title = "ذخیره فایل اکسل"
         save.DefaultExt = "xls"
         save.OverwritePrompt = True
@@ -139,6 +140,7 @@ Public Class frmEquimentSum
         Dim MaxDate As Long = 0
         Dim ValueEqui As Long = 0
         errText.Clear()
+        SumFailed = False
         Try
             If MsgFlags = True Then
                 EqList.DataSource = Nothing
@@ -192,6 +194,11 @@ Public Class frmEquimentSum
                         Select Case dgvEquiment.GetRowCellValue(i, Colzjff)
                             Case "روش خط مستقيم (خط مستقيم)"
                                 i_nx = Int(Val(dgvEquiment.GetRowCellValue(i, Colnx)))
+                                If i_nx <= 0 Then
+                                    dgvEquiment.SetRowCellValue(i, ColDayDispose, 0)
+                                    dgvEquiment.SetRowCellValue(i, colDisposeTotal, 0)
+                                    Exit Select
+                                End If
                                 ' Straight line charges cost / life in years / 365 per day, times
                                 ' the day count. Cost 3,650,000 with a life of 10 over 100 days
                                 ' gives 1,000 × 100 = 100,000.
@@ -290,6 +297,7 @@ Public Class frmEquimentSum
             Cursor = Cursors.Default
 
         Catch ex As Exception
+            SumFailed = True
             Cursor = Cursors.Default
             SQLLib.PushErr("CmdSave: Unknown Error! " & ex.Message, s)
 
@@ -427,15 +435,24 @@ Public Class frmEquimentSum
         Cursor = Cursors.WaitCursor
         ' Recomputes with the current dates and selections so the saved figures match them.
         SumZC(False)
+        If SumFailed Then
+            BtnExit.Enabled = True
+            Me.btncalc.Enabled = True
+            Me.btnret.Enabled = True
+            Me.BtnExcel.Enabled = True
+            Me.BtnRefresh.Enabled = True
+            Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         tran = Pub1.MyCn.BeginTransaction
 
         allcom = ""
 
         For i = 0 To dgvEquiment.RowCount - 1
-            ' A row is saved when it passes OkForCalc and its charge is non-zero, since the charge
-            ' is coerced to Boolean. The sel flag is not read here.
-            If OkForCalc(i) And dgvEquiment.GetRowCellValue(i, colDisposeTotal) Then
+            ' A row is saved when it is selected, passes OkForCalc and its charge is non-zero,
+            ' since the charge is coerced to Boolean.
+            If CBool(dgvEquiment.GetRowCellValue(i, ColSel)) And OkForCalc(i) And dgvEquiment.GetRowCellValue(i, colDisposeTotal) Then
                 Dim cots As Long = Val(dgvEquiment.GetRowCellValue(i, colDisposeTotal))
                 If cots > 0 Then
                     ' The -1 values mark the row as not yet on an accounting document. The
@@ -535,7 +552,7 @@ AfterCommit:
         Cursor = Cursors.Default
         If Not SQLLib.CheckAdoErr(Err, s, False) Then
             If Not SQLLib.CheckVBErr(s) Then
-                SQLLib.PushErr("CmdSave: اطلاعات اموال " + dgvEquiment.GetRowCellValue(i, Colbh).ToString + "  چک گردد ", s)
+                SQLLib.PushErr("CmdSave: اطلاعات اموال " + Convert.ToString(dgvEquiment.GetRowCellValue(i, Colbh)) + "  چک گردد ", s)
             End If
         End If
         ' tran is Nothing when the error happened before BeginTransaction, so nothing is rolled
