@@ -553,6 +553,7 @@ Partial Class frmEquipmentClear
         Me.GridBand1.Columns.Add(Me.Colmc)
         Me.GridBand1.Columns.Add(Me.Colxh)
         Me.GridBand1.Columns.Add(Me.Colzclb)
+        Me.GridBand1.Columns.Add(Me.Coldetailcodedesc)
         Me.GridBand1.Columns.Add(Me.Colzjff)
         Me.GridBand1.Columns.Add(Me.Colrzrq)
         Me.GridBand1.Columns.Add(Me.Colljzj)
