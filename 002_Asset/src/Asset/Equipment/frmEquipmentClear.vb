@@ -175,12 +175,12 @@ L_ErrorHandler:
                                 ReadOnly:=True, _
                                 ConnTimeOut:=3600)
         Else
-            ' The WHERE is on S.bh, the right side of the LEFT JOIN, so a disposal with no
-            ' matching As_AssetSaleLog row drops out of the filtered list. Single quotes are
+            ' The WHERE is on C.bh, the left side of the LEFT JOIN, so a disposal with no
+            ' matching As_AssetSaleLog row stays in the filtered list. Single quotes are
             ' doubled before BH is concatenated.
             strorderby = "SELECT cast(0 as bit) as sel,C.qlfs,C.bh,C.mc,C.xh,S.zclb,S.detailcodedesc,C.cfdd,dbo.NtoD(S.rzrq) AS rzrq,S.zcyz,S.ljzj,S.zcjz,S.jczl,S.zjff,S.nx,S.valdispose,C.tempdocnoclear,C.docyearclear,C.idAutoDocclear " & _
                       " FROM dbo.As_zcClear C LEFT OUTER JOIN dbo.As_AssetSaleLog S " & _
-                       " ON S.bh = C.bh Where S.bh='" & BH.Trim.Replace("'", "''") & "'"
+                       " ON S.bh = C.bh Where C.bh='" & BH.Trim.Replace("'", "''") & "'"
             sqlct = Nothing
             strsql = ""
             myTable = SelectX(strSQLstr:=strorderby, _
@@ -297,6 +297,7 @@ L_ErrorHandler:
             Exit Sub
         End If
         Dim OneSel As Boolean = False
+        Dim strLastBH As String = ""
         If (Me.EqList.RowCount > 0) Then
             For i As Integer = 0 To Me.EqList.RowCount - 1
                 ' sel comes from cast(0 as bit) in the query, so it is never null.
@@ -328,13 +329,14 @@ L_ErrorHandler:
 
                         ' The returned document id goes into TxtTempDocNo, which is hidden.
                         Me.TxtTempDocNo.Text = IdAutoDocClear.ToString
-                        Call LoadIntoDest(Me.EqList.GetRowCellValue(i, "bh").ToString.Trim)
+                        strLastBH = Me.EqList.GetRowCellValue(i, "bh").ToString.Trim
 
                         MsgBox("عملیات برگشت با موفقیت انجام شد")
                     End If
                 End If
             Next i
         End If
+        If strLastBH <> "" Then Call LoadIntoDest(strLastBH)
         If Not (OneSel) Then
             MsgBox("هیچ ردیقی برای برگشت انتخاب نشده")
 
@@ -367,6 +369,7 @@ L_ErrorHandler:
         Dim mTrans As SqlTransaction = Nothing
         Dim mItemId As Short = -1
         Dim OneSel As Boolean = False
+        Dim strLastBH As String = ""
         If (Me.EqList.RowCount > 0) Then
             For i As Integer = 0 To Me.EqList.RowCount - 1
                 If CBool(Me.EqList.GetRowCellValue(i, "sel")) Then
@@ -392,13 +395,14 @@ L_ErrorHandler:
                         mTrans.Commit()
 
                         Me.TxtTempDocNo.Text = IdAutoDocClear.ToString
-                        Call LoadIntoDest(Me.EqList.GetRowCellValue(i, "bh").ToString.Trim)
+                        strLastBH = Me.EqList.GetRowCellValue(i, "bh").ToString.Trim
 
                         MsgBox("عملیات حذف با موفقیت انجام شد")
                     End If
                 End If
             Next i
         End If
+        If strLastBH <> "" Then Call LoadIntoDest(strLastBH)
         If Not (OneSel) Then
             MsgBox("هیچ ردیقی برای حذف انتخاب نشده")
 
