@@ -95,6 +95,7 @@ Public Class frmEquipmentTamir
             dtpTransDate.Focus()
             Exit Sub
         End If
+        On Error GoTo TrapErr
         If txtTamir.Text.Trim() <> "" Or Val(txtTamir.Text.Trim()) > 0 Then
             myTrans = Pub1.MyCn.BeginTransaction
             ' Repairs are posted under the DocTrans document type. The tax defaults to "0" when
@@ -102,6 +103,7 @@ Public Class frmEquipmentTamir
             If Not oper.AssetDocTamirGen(txtBH.Text, EnmAssetDocType.DocTrans, DateConvert.DtoN(dtpTransDate.Text), txtTamir.Text, txtTamirTax.Text, TxtPerson.Text, myTrans) Then GoTo TrapErr
             If ErrNum < 0 Then GoTo TrapErr
             myTrans.Commit()
+            myTrans = Nothing
         End If
         MessageBox.Show("تعمیر این پلاک با موفقیت انجام شد!", "توجه", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
         LoadInformation()
@@ -217,11 +219,13 @@ TrapErr:
             Exit Sub
         End If
 
-        If txtTamir.Text.Trim() <> "" Or Val(txtTamir.Text.Trim()) > 0 Then
+        On Error GoTo TrapErr
+        If Val(EqGrid.GetFocusedRowCellDisplayText("Price")) > 0 Then
             myTrans = Pub1.MyCn.BeginTransaction
             If Not oper.AssetDocTamirGenRet(EqGrid.GetFocusedRowCellDisplayText("bh"), EnmAssetDocType.DocTrans, Pub1.curDateN, Val(EqGrid.GetFocusedRowCellDisplayText("Price")), Val(EqGrid.GetFocusedRowCellDisplayText("Tax")), Val(EqGrid.GetFocusedRowCellDisplayText("detailcode")), myTrans) Then GoTo TrapErr
             If ErrNum < 0 Then GoTo TrapErr
             myTrans.Commit()
+            myTrans = Nothing
         End If
 
         MsgBox(" ! سند برگشت انتقال با موفقیت  زده شد ", MsgBoxStyle.OkOnly, "توجه")
