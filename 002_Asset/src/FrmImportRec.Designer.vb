@@ -294,7 +294,7 @@
         '
         'OpenFileDialogExcel
         '
-        Me.OpenFileDialogExcel.DefaultExt = "*.XlSX|*.XLS"
+        Me.OpenFileDialogExcel.DefaultExt = "xlsx"
         Me.OpenFileDialogExcel.Filter = "Excel|*.Xls|Excel 2007|*.Xlsx"
         Me.OpenFileDialogExcel.Title = "تعیین مسیر فایل اکسل"
         '
