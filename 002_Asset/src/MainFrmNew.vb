@@ -70,6 +70,7 @@ Public Class MainFrmnew
     Private Sub BTNEqInsert_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTNEqInsert.ItemClick
         Dim frmEquInsert As New frmEquipmentInsert
         frmEquInsert.ShowInTaskbar = False
+        AddHandler frmEquInsert.FormClosed, Sub() GridDataRefresh()
         frmEquInsert.Show(Me)
         GridDataRefresh()
     End Sub
