@@ -29,6 +29,11 @@ Friend Class frmArz_New
             Exit Sub
         End If
 
+        If Not UserAcR.IsWrite Then
+            MsgBox("اجازه ثبت نداريد")
+            Exit Sub
+        End If
+
         i = MsgBox("آيا مطمئن هستيد؟", MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
         If i = 7 Then Exit Sub
 
@@ -231,7 +236,7 @@ ExitSub:
                 Success = True
                 SQL = "Update A_Arz Set  BaseFlag=0 "
                 If SQLLib.ExecuteX(SQL, False, 200, False, True, 0, mycomm) < 0 Then GoTo ExitSub
-                SQL = "Update A_Arz Set  BaseFlag=1  where Acode=0"
+                SQL = "Update A_Arz Set  BaseFlag=1  where Acode=" & SqlNumber(fglist.TextMatrix(1, clACode))
                 If SQLLib.ExecuteX(SQL, False, 200, False, True, 0, mycomm) < 0 Then GoTo ExitSub
         End Select
         Success = False
@@ -259,17 +264,19 @@ ExitSub:
 
 
     Private Sub fglist_KeyPressEdit(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles fglist.KeyPressEdit
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         With fglist
             Select Case eventArgs.Col
                 Case clAPrice, clBaseRate
-                    Tools.PrgKeyPress(AscW(eventArgs.KeyChar), mduRS.KeyMode.OnlyNumericWithDecPoint)
+                    Tools.PrgKeyPress(KeyAscii, mduRS.KeyMode.OnlyNumericWithDecPoint)
                 Case clChangeDate
                     If eventArgs.KeyChar = "/" Then Exit Sub
-                    Tools.PrgKeyPress(AscW(eventArgs.KeyChar), mduRS.KeyMode.OnlyNumeric)
+                    Tools.PrgKeyPress(KeyAscii, mduRS.KeyMode.OnlyNumeric)
                 Case clACode
-                    Tools.PrgKeyPress(AscW(eventArgs.KeyChar), mduRS.KeyMode.OnlyNumeric)
+                    Tools.PrgKeyPress(KeyAscii, mduRS.KeyMode.OnlyNumeric)
             End Select
         End With
+        If KeyAscii = 0 Then eventArgs.Handled = True Else eventArgs.KeyChar = ChrW(KeyAscii)
     End Sub
 
     Private Function SqlNumber(ByVal Text As String) As String
