@@ -39,8 +39,8 @@ Public Class frmAssetBuyDef
             YearRdnoUse = CType(_YearRdnoUse, Integer)
         End If
         OWnedForm = _OwnedFrom
-        Me.ShowDialog(_OwnedFrom)
-        ' This runs only after the dialog has closed, however it was closed, and copies whichever
+        If Me.ShowDialog(_OwnedFrom) <> Windows.Forms.DialogResult.OK Then Exit Sub
+        ' This runs only after the dialog has closed with OK, and copies whichever
         ' row is still ticked.
         FillerParrent()
     End Sub
@@ -123,6 +123,7 @@ error_check:
     End Sub
 
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
