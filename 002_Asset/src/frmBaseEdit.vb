@@ -62,8 +62,13 @@ Friend Class frmBaseEdit
                     Dim sqlstr As String
                     sqlstr = "ID=" & cNode_.Name
 
-                    ' Assumes the ID matches a row; Rows(0) is read without a count check.
+                    ' A row no longer found is reported, and OK is disabled before Rows(0) is read.
                     Dim dt As DataTable = UseX("As_BaseZclb", sqlstr, Nothing, "", 0, 200, False, 3600)
+                    If dt.Rows.Count = 0 Then
+                        JMPUB.Message.Msg("Internal Error, Parent record not found ", MsgBoxStyle.OkOnly)
+                        CmdOk.Enabled = False
+                        Exit Sub
+                    End If
 
                     TxtZclb.Text = dt.Rows(0)!zclb
                     TxtSecondId.Text = NullCheck(dt.Rows(0)!secondID, "")
@@ -143,8 +148,8 @@ Friend Class frmBaseEdit
                     & If(Trim(TxtCalcAstCode.Text) = "", "NULL", SqlNumber(TxtCalcAstCode.Text)) & "," _
                     & IIf(Trim(CmbZjfs.SelectedItem) = "", "NULL", "'" & Replace(Trim(CmbZjfs.EditValue), "'", "''") & "'") & "," _
                     & If(Not IsNumeric(Trim(TxtNx.Text)), "NULL", SqlNumber(TxtNx.Text)) & "," _
-                    & If(Not IsNumeric(Trim(TxtJczl.Text)), "NULL", SqlNumber(TxtJczl.Text)) & ",'" _
-                    & IIf(Trim(cmbCategory.EditValue) = "", "NULL", Replace(Trim(cmbCategory.EditValue), "'", "''")) & "')"
+                    & If(Not IsNumeric(Trim(TxtJczl.Text)), "NULL", SqlNumber(TxtJczl.Text)) & "," _
+                    & IIf(Trim(cmbCategory.EditValue) = "", "NULL", "'" & Replace(Trim(cmbCategory.EditValue), "'", "''") & "'") & ")"
 
                 Ars = ExecuteX(Mysql, False, 200, False, True, 0, Nothing)
 
@@ -164,20 +169,20 @@ Friend Class frmBaseEdit
                     CmdOk.Enabled = False
                     Exit Sub
                 End If
-                Mysql = "UPDATE As_BaseZclb SET secondID=" & TxtSecondId.Text & _
+                Mysql = "UPDATE As_BaseZclb SET secondID=" & If(Trim(TxtSecondId.Text) = "", "NULL", TxtSecondId.Text) & _
                 ",zclb='" & Replace(TxtZclb.Text, "'", "''") & "' ," & _
                 "asset=" & If(Trim(TxtAstCode.Text) = "", "NULL", SqlNumber(TxtAstCode.Text)) & "," & _
                 "disposetotal=" & If(Trim(TxtDepAstCode.Text) = "", "NULL", SqlNumber(TxtDepAstCode.Text)) & "," & _
                 "disposecost=" & If(Trim(TxtCalcAstCode.Text) = "", "NULL", SqlNumber(TxtCalcAstCode.Text)) & "," & _
                 "zjff=" & IIf(Trim(CmbZjfs.SelectedItem) = "", "NULL", "'" & Replace(Trim(CmbZjfs.EditValue), "'", "''") & "'") & "," & _
                 "nx=" & If(Not IsNumeric(Trim(TxtNx.Text)), "NULL", SqlNumber(TxtNx.Text)) & "," & _
-                "jczl=" & If(Not IsNumeric(Trim(TxtJczl.Text)), "NULL", SqlNumber(TxtJczl.Text)) & ",category='" & _
-                IIf(Trim(cmbCategory.EditValue) = "", "NULL", Replace(Trim(cmbCategory.EditValue), "'", "''")) & "' WHERE ID=" & cNode_.Name
+                "jczl=" & If(Not IsNumeric(Trim(TxtJczl.Text)), "NULL", SqlNumber(TxtJczl.Text)) & ",category=" & _
+                IIf(Trim(cmbCategory.EditValue) = "", "NULL", "'" & Replace(Trim(cmbCategory.EditValue), "'", "''") & "'") & " WHERE ID=" & cNode_.Name
                 Ars = ExecuteX(Mysql, False, 200, False, True, 0, Nothing)
-                cNode_.Text = TxtZclb.Text
                 If Ars < 0 Then
                     GoTo MyErrorHnd
                 Else
+                    cNode_.Text = TxtZclb.Text
                     MsgBox("اطلاعات با موفقیت ویرایش شد!")
                 End If
         End Select
@@ -247,6 +252,7 @@ MyErrorHnd:
         Dim sqlstr As String
         sqlstr = "AstAccCode = " & SqlNumber(TxtAstCode.Text)
         Dim dt As DataTable = UseX("A_AstAccIdent", sqlstr, Nothing, "", 0, 200, False, 3600)
+        If dt Is Nothing OrElse SqlError < 0 Then Exit Sub
         If dt.Rows.Count = 0 Then
             JMPUB.Message.Msg("اين حساب تعريف نشده است.", MsgBoxStyle.OkOnly)
             TxtAstCode.Text = ""
