@@ -85,7 +85,6 @@ Partial Public Class frmImportData
         ' column captions as headers, so an exported file can be loaded back in.
         xlsExportOptions1.SheetName = "Sheet1"
 
-        FilePath = FilePath.Replace("\", "\\")
         EqGrid.ExportToXls(FilePath, xlsExportOptions1)
     End Sub
 
