@@ -274,10 +274,9 @@ Partial Public Class frmImportData
         txtXH.Text = xh
         cmbZclb.EditValue = Zclb
         txtXxpz.Text = Xxpz
-        ' The existing text is kept unless the box is blank or holds exactly this text. A
-        ' different spelling of the mismatch marker does not count, so the box keeps its current
-        ' text in that case.
-        If txtGjbh.Text = "" Or txtGjbh.Text = "/نا برابر/" Then
+        ' The existing text is kept unless the box is blank or holds the mismatch marker. The
+        ' marker is spelled here exactly as the loop above writes it.
+        If txtGjbh.Text = "" Or txtGjbh.Text = "{نابرابر}" Then
             txtGjbh.Text = Gjbh
         End If
         txtSccj.Text = Sccj
