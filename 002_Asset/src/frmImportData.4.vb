@@ -273,8 +273,8 @@ Partial Public Class frmImportData
                 Exit Function
             End If
             ' Quantity times unit price must be positive. For example, 2 * 0 = 0 fails. The check
-            ' is skipped when dj or ljzj holds the marker.
-            If Val(Val(txtSL.Text) * Val(txtdj.Text)) <= 0 And (Me.txtdj.Text <> "{نابرابر}" AndAlso Me.txtLjzj.Text <> "{نابرابر}") Then
+            ' is skipped when dj or sl holds the marker.
+            If Val(Val(txtSL.Text) * Val(txtdj.Text)) <= 0 And (Me.txtdj.Text <> "{نابرابر}" AndAlso Me.txtSL.Text <> "{نابرابر}") Then
                 ErrText.SetError(txtdj, "قیمت خرید نمی تواند صفر یا منفی شود!")
                 txtdj.Focus()
                 check_validation = False
