@@ -110,7 +110,7 @@ Partial Public Class frmImportData
             ' GetSelectedRows returns row handles, which the get and set calls below expect.
             Index = Me.EqGrid.GetSelectedRows()(CNT)
 
-            sybm = Me.EqGrid.GetRowCellValue(Index, Me.EqGrid.Columns("sybm"))
+            sybm = Convert.ToString(Me.EqGrid.GetRowCellValue(Index, Me.EqGrid.Columns("sybm")))
 
             ' One row without a cost center stops the loop, and rows already handled keep their
             ' new tags.
