@@ -281,11 +281,14 @@ errHandler:
                 Exit Sub
             End If
 
-            ' Backup and data files are paired by list position, not by name, and each copy
-            ' overwrites its target. If Bak holds more files than Data, indexing DatFiles throws
-            ' and the Catch reports it, but files copied before that point stay replaced.
+            ' Backup and data files are paired by file name, and each copy overwrites its
+            ' target. A backup with no data file of the same name is skipped.
             For kk = 0 To UBound(BakFiles)
-                System.IO.File.Copy(BakFiles(kk), DatFiles(kk), True)
+                For Each DatFile As String In DatFiles
+                    If String.Compare(System.IO.Path.GetFileName(DatFile), System.IO.Path.GetFileName(BakFiles(kk)), True) = 0 Then
+                        System.IO.File.Copy(BakFiles(kk), DatFile, True)
+                    End If
+                Next
             Next
         Catch ex As Exception
             MsgBox("خطا" & ex.Message)
