@@ -52,6 +52,15 @@ Friend Class frmPersonCredit
         PrgKeyPress(KeyAscii, KeyMode.Number)
     End Sub
 
+    Private Sub flxCredit_KeyPressEdit(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles flxCredit.KeyPressEdit
+        Dim KeyAscii As Short = AscW(e.KeyChar)
+        PrgKeyPress(KeyAscii, KeyMode.Number)
+        e.KeyChar = ChrW(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
+    End Sub
+
     Private Sub frmPersonCredit_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         CFP(Me)
         RSDetailClass = SelectX("Select ClassCode as Code , ClassDesc as Name from A_DetailClass where  classType in ( 2 , 5 ,8 , 11 ) ", Nothing, "", True, 0, 200, False, False, 3600)
