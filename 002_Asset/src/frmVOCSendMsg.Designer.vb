@@ -72,6 +72,7 @@ Partial Class frmVOCSendMsg
         Me.msgDesc.ForeColor = System.Drawing.SystemColors.WindowText
         Me.msgDesc.Location = New System.Drawing.Point(16, 56)
         Me.msgDesc.MaxLength = 0
+        Me.msgDesc.Multiline = True
         Me.msgDesc.Name = "msgDesc"
         Me.msgDesc.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.msgDesc.Size = New System.Drawing.Size(233, 113)
