@@ -134,6 +134,8 @@ ErrHandler1:
                     Exit Sub
                 End If
                 Err.Clear()
+                On Error GoTo -1
+                SMsg = ""
 NextStep:
             End If
 		Next R
