@@ -236,6 +236,7 @@ err1:
             If Not myTrans Is Nothing Then
                 myTrans.Rollback()
             End If
+            MsgBox("ثبت انجام نشد " & Err.Description)
             Err.Clear()
             exit_Renamed.Focus()
         End If
