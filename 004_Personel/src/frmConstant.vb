@@ -22,7 +22,7 @@ Friend Class frmConstant
             Manager.Text = ""
 
         Else
-            ' Runs on every activation and refills from pconst, which is read only in Load. A
+            ' Runs on every activation and refills from pconst, which is read in Load and after each save. A
             ' stored 0 shows as blank, and saving writes a blank back as 0.
             CYear.Text = CStr(IIf(pconst.Rows(0).Item("Cyear") = 0, "", pconst.Rows(0).Item("Cyear")))
             CoeOver.Text = CStr(IIf(pconst.Rows(0).Item("coeover") = 0, "", pconst.Rows(0).Item("coeover")))
@@ -94,6 +94,10 @@ Friend Class frmConstant
             If SQLLib.ExecuteX(sSQL, False, 200) < 0 Then
                 MsgBox("ثبت انجام نشد")
             End If
+            pconst = SQLLib.UseX("P_constant", "")
+        Else
+            MsgBox("ثبت انجام نشد")
+            Exit Sub
         End If
         ' A blank year gives Val 0, so CurYear becomes "0".
         CurYear = CStr(Val(CYear.Text))
