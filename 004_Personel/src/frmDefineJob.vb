@@ -124,7 +124,7 @@ Err_Cmd_Save:
         End If
         ' ErrCall is cleared right after Commit, so a failure in the message or the reload that
         ' follows never rolls back a transaction that is already committed.
-        If ErrCall Then
+        If ErrCall AndAlso myTrans IsNot Nothing Then
             myTrans.Rollback()
             ErrCall = False
         End If
