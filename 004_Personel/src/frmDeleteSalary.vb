@@ -88,6 +88,7 @@ PError:
                 ' Any error in this row jumps to the prompt below, which asks whether to continue
                 ' with the other rows.
                 On Error GoTo PError
+                msg = ""
                 Dim Rs As DataTable
                 ' Column 12 checked turns on the paid-period and delay checks; otherwise the row
                 ' goes straight to the insert.
@@ -128,6 +129,7 @@ PError:
                     Exit Sub
                 End If
                 Err.Clear()
+                On Error GoTo -1
             End If
 NextRow:
         Next Ret
