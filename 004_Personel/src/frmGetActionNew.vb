@@ -37,6 +37,7 @@ Friend Class frmGetActionNew
             If rsActionSql.Rows.Count = 0 Then
                 Message.Msg("اطلاعات بازيابي اطلاعات كامل نيست")
                 FileClose(1)
+                m_Save.Enabled = False
                 Exit Sub
             End If
             ' IsYMinText = 0 means the period is typed in. Otherwise it is read from the file.
@@ -143,7 +144,14 @@ Friend Class frmGetActionNew
 
         ' The deletion of uncalculated rows and all the inserts commit or roll back together.
         MyTran = Pub1.MyCn.BeginTransaction
-        If Save_Data(MyTran) Then
+        Dim Saved As Boolean
+        Try
+            Saved = Save_Data(MyTran)
+        Catch
+            MyTran.Rollback()
+            Throw
+        End Try
+        If Saved Then
             MyTran.Commit()
             InfLabel.Text = "اطلاعات كاركرد براي  " & InsRecNo & "  نفر منتقل شد"
             m_Save.Enabled = False
@@ -161,6 +169,7 @@ Friend Class frmGetActionNew
         Dim Flag As Boolean
 
         Flag = False
+        On Error Resume Next
         Err.Clear()
         FileOpen(Arn, Fname, OpenMode.Input)
         If Err.Number > 0 Then
@@ -467,7 +476,9 @@ Nxt:
             ' The staged rows are committed here so that m_Save can read them later in a separate
             ' transaction.
             MyTran = Pub1.MyCn.BeginTransaction
-            If ReadData(MyTran) Then
+            Dim Loaded As Boolean = False
+            Loaded = ReadData(MyTran)
+            If Loaded Then
                 MyTran.Commit()
                 InfLabel.Text = "فایل اطلاعات كاركرد براي    " & InsRecNo & "  نفر" & " بارگذاری گردید"
                 ' After a successful load the button is disabled, so each form opening loads one
@@ -476,6 +487,7 @@ Nxt:
             Else
                 InfLabel.Text = "خطا !!!" & "بارگذاری فایل اطلاعات انجام نشد"
                 MyTran.Rollback()
+                FileClose(1)
             End If
         End If
 
