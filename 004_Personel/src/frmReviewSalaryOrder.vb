@@ -62,6 +62,7 @@ Friend Class frmReviewSalaryOrder
 	''' A click reloads even on the current row.
 	''' </summary>
 	Private Sub fgListH_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles fgListH.Click
+        If fgListH.Row < fgListH.FixedRows Or fgListH.Row >= fgListH.Rows Then Exit Sub
         Call Fill_fgList(CInt(fgListH.get_TextMatrix(fgListH.Row, clPcode)))
 	End Sub
 
