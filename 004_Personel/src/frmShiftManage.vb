@@ -36,6 +36,7 @@ Friend Class frmShiftManage
 
         If Not UserAcR.IsRead Then
             eMsg(enmMssg.IsNoAccess, MsgBoxStyle.OkOnly)
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             Exit Sub
         End If
         With Me
@@ -70,7 +71,6 @@ Friend Class frmShiftManage
         On Error GoTo ErrHandler
         Dim TmpObj As SaveFileDialog = New SaveFileDialog
         Dim saveFileName As String = ""
-        On Error Resume Next
         TmpObj.Filter = "Excel files (*.xlsx)|*.xlsx"
         TmpObj.Title = "ذخیره فایل اکسل"
         TmpObj.DefaultExt = "xlsx"
@@ -227,7 +227,7 @@ ErrHandler:
         SplitContainer1.Enabled = False
 
         For X As Integer = 0 To GV.RowCount - 1
-            If GV.IsRowVisible(X) Then
+            If GV.IsDataRow(X) Then
 
 
                 TS = MyCn.BeginTransaction()
@@ -241,12 +241,12 @@ ErrHandler:
                                                                        ShiftTemp, ShiftDesc, MinVal, 
                                                                        MaxVal) 
                                                            VALUES ({0},{1}, '{2}',{3},{4} ,
-                                                                   '{5}',{6}, '{7}', {8}, '{9}',
-                                                                   '{10}', '{11}') ",
+                                                                   '{5}',{6}, '{7}', {8}, {9},
+                                                                   {10}, {11}) ",
                                                               GV.GetRowCellValue(X, "PCode"), GV.GetRowCellValue(X, "DepId"), QuoteText(GV.GetRowCellDisplayText(X, "DepName")), IIf(IsDBNull(GV.GetRowCellValue(X, "idBase")), "NULL", GV.GetRowCellValue(X, "idBase")),
                                                               GV.GetRowCellValue(X, "InvCode"), QuoteText(GV.GetRowCellValue(X, "InvName")), GV.GetRowCellValue(X, "ActionDate"), QuoteText(GV.GetRowCellValue(X, "ActionDateStr")),
-                                                              GV.GetRowCellValue(X, "ShiftTemp"), QuoteText(IIf(IsDBNull(GV.GetRowCellValue(X, "ShiftDesc")), "NULL", GV.GetRowCellValue(X, "ShiftDesc"))), QuoteText(IIf(IsDBNull(GV.GetRowCellValue(X, "MinVal")), "NULL", GV.GetRowCellValue(X, "MinVal"))),
-                                                              QuoteText(IIf(IsDBNull(GV.GetRowCellValue(X, "MaxVal")), "NULL", GV.GetRowCellValue(X, "MaxVal"))))
+                                                              IIf(IsDBNull(GV.GetRowCellValue(X, "ShiftTemp")), "NULL", GV.GetRowCellValue(X, "ShiftTemp")), IIf(IsDBNull(GV.GetRowCellValue(X, "ShiftDesc")), "NULL", "'" & QuoteText(GV.GetRowCellValue(X, "ShiftDesc")) & "'"), IIf(IsDBNull(GV.GetRowCellValue(X, "MinVal")), "NULL", "'" & QuoteText(GV.GetRowCellValue(X, "MinVal")) & "'"),
+                                                              IIf(IsDBNull(GV.GetRowCellValue(X, "MaxVal")), "NULL", "'" & QuoteText(GV.GetRowCellValue(X, "MaxVal")) & "'"))
 
                 r = ExecuteX(Sql, False, 200, False, False, ErrNo + 1, TS)
                 If r < -1 Then GoTo ErrHandler_Renamed
