@@ -238,6 +238,7 @@ Public Class FrmGoodGen
             For Each box As CheckedListBoxItem In cmbBox.Properties.Items
                 If box.CheckState = CheckState.Checked Then subList.Add("'" + SqlText(box.Value) + "'")  'ایجاد لیست جدید
             Next
+            If subList.Count = 0 Then subList.Add("''")
             newList.Add(subList) 'اضافه کردن لیست جدید به لیست کلی
         Next
 
@@ -246,14 +247,14 @@ Public Class FrmGoodGen
             Dim templist As New List(Of String)
             For Each currentString As String In currentList
                 For Each listString As String In list
-                    templist.Add(currentString + listString + ",") ' تشکیل استرینگ جدید ی که در برگیرنده ترکیب تمام استرینگ های ستون های قبلی و جدید می باشد
+                    templist.Add(currentString & listString & ControlChars.NullChar) ' تشکیل استرینگ جدید ی که در برگیرنده ترکیب تمام استرینگ های ستون های قبلی و جدید می باشد
                 Next
             Next
             currentList = templist ' همه ترکیبات در درون لیست
         Next
 
         For Each tmp As String In currentList
-            Dim tempval As String = tmp.TrimEnd(",")
+            Dim tempval As String = tmp.TrimEnd(ControlChars.NullChar)
             result.Add(tempval)
         Next
 
@@ -307,7 +308,7 @@ Public Class FrmGoodGen
         For Each resultstring In result
             Dim drow As DataRow = dtb.NewRow
             drow("batchFlag") = False
-            mySplitVals = resultstring.Split(",")
+            mySplitVals = resultstring.Split(ControlChars.NullChar)
             Dim dt As Object =
                     JMPUB.SQLLib.SelectX(
                         String.Format("Select  dbo.GoodCodeGen({0},{1},{2},{3},{4},{5},{6},{7},{8})", mySplitVals(0), "''",
@@ -322,9 +323,9 @@ Public Class FrmGoodGen
             drow("GoodName") = GoodName.Text
             drow("CountUnit") = _dcmCountunit_1.Text
             drow("SecondUnit") = _dcmCountunit_2.Text
-            drow("UnitsRatio") = Ratio.Text
+            drow("UnitsRatio") = If(Ratio.Text.Trim = "", CObj(DBNull.Value), CObj(Ratio.Text))
             drow("CatCode") = cmbCatCode.SelectedValue
-            drow("GCode") = GrpCode.Text
+            drow("GCode") = If(GrpCode.Text.Trim = "", CObj(DBNull.Value), CObj(GrpCode.Text))
             drow("OtherT3") = txtBarCode.Text
             drow("Spec1") = mySplitVals(0).TrimEnd("'").TrimStart("'").Replace("''", "'")
             drow("Spec2") = mySplitVals(1).TrimEnd("'").TrimStart("'").Replace("''", "'")
@@ -384,7 +385,7 @@ Public Class FrmGoodGen
                                               SqlText(VGood.GetRowCellValue(i, "GoodName")),
                                               SqlText(VGood.GetRowCellValue(i, "CountUnit")),
                                               SqlText(VGood.GetRowCellValue(i, "SecondUnit")),
-                                              VGood.GetRowCellValue(i, "UnitsRatio"),
+                                              JMPUB.Tools.NullCheck(VGood.GetRowCellValue(i, "UnitsRatio"), "Null"),
                                               GoodGroupId,
                                               IIf(CBool(VGood.GetRowCellValue(i, "batchFlag")), "0", "1"),
                                               IIf(chkMaliat.Checked = True, "1", "0"))
@@ -568,7 +569,7 @@ Public Class FrmGoodGen
         End If
 
         For i As Integer = 0 To flx2.ColumnCollection.Count - 1
-            If Not IsDBNull(dt.Rows(0)(i)) And i <= dt.Columns.Count Then
+            If i + 1 < dt.Columns.Count AndAlso Not IsDBNull(dt.Rows(0)(i + 1)) Then
                 flx2.ColumnCollection.Item(i).Caption = dt.Rows(1)(i + 1)
                 flx2.ColumnCollection.Item(i).Name = dt.Rows(0)(i + 1)
             End If
@@ -610,7 +611,7 @@ Err_btnImport_Click:
 
     Private Sub _dcmSpec__Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles _dcmSpec_1.Validating, _dcmSpec_3.Validating, _dcmSpec_2.Validating, _dcmSpec_4.Validating, _dcmSpec_6.Validating, _dcmSpec_5.Validating, _dcmSpec_8.Validating, _dcmSpec_7.Validating, _dcmSpec_13.Validating, _dcmSpec_14.Validating, _dcmSpec_15.Validating, _dcmSpec_11.Validating, _dcmSpec_12.Validating
 
-        If _dcmSpec_1.EditValue.ToString.Contains(",") Or _dcmSpec_2.EditValue.ToString.Contains(",") Or _dcmSpec_3.EditValue.ToString.Contains(",") Or _dcmSpec_4.EditValue.ToString.Contains(",") Or _dcmSpec_5.EditValue.ToString.Contains(",") Or _dcmSpec_6.EditValue.ToString.Contains(",") Or _dcmSpec_7.EditValue.ToString.Contains(",") Or _dcmSpec_8.EditValue.ToString.Contains(",") Or _dcmSpec_11.EditValue.ToString.Contains(",") Or _dcmSpec_12.EditValue.ToString.Contains(",") Or _dcmSpec_13.EditValue.ToString.Contains(",") Or _dcmSpec_14.EditValue.ToString.Contains(",") Or _dcmSpec_15.EditValue.ToString.Contains(",") Then
+        If Convert.ToString(_dcmSpec_1.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_2.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_3.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_4.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_5.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_6.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_7.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_8.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_11.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_12.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_13.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_14.EditValue).Contains(",") Or Convert.ToString(_dcmSpec_15.EditValue).Contains(",") Then
             e.Cancel = True
             Dim cc = DirectCast(sender, DevExpress.XtraEditors.CheckedComboBoxEdit)
             cc.ErrorText = "فقط یک مقدار انتخاب گردد"
