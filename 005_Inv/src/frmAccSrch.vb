@@ -8,7 +8,7 @@ Partial Friend Class frmAccSrch
     Sub use_level()
         Select Case Level
             Case 1
-                Adodc1.DataSource = UseX("Z_AccSrch_v1", " Parent = " & Cond_)
+                Adodc1.DataSource = UseX("Z_AccSrch_v1", "")
                 SSPanel1.Text = "گروه هاي حساب "
             Case 2
                 Adodc1.DataSource = UseX("Z_AccSrch_v2", " Parent = " & Cond_)
@@ -45,8 +45,7 @@ Partial Friend Class frmAccSrch
     Private Sub cmdPrev_Click(eventSender As Object, eventArgs As EventArgs) Handles cmdPrev.Click
         If Level = 1 Then Exit Sub
         Level = Level - 1
-        ' Restore the parent filter saved when this level was entered; level 1 gets the 0 set on
-        ' load.
+        ' Restore the parent filter saved when this level was entered; level 1 lists every group.
         Cond_ = cnd(Level)
         use_level()
         If Level = 1 Then
