@@ -49,7 +49,7 @@ Partial Friend Class frmBatch
             Else
                 ' Only the first matching row is used if several share the code.
                 batchLife = DT.Rows(0).Item("batchLife")
-                If System.Convert.ToSingle(DT.Rows(0).Item("Spec8")) > 0 Then
+                If Not IsDBNull(DT.Rows(0).Item("Spec8")) AndAlso System.Convert.ToSingle(DT.Rows(0).Item("Spec8")) > 0 Then
                     ' Column 8 is only ever made visible here, never hidden. After one good with
                     ' Spec8 above zero, it stays shown for later goods.
                     GV.Columns(8).Visible = True
