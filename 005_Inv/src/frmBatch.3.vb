@@ -259,8 +259,10 @@ Partial Friend Class frmBatch
             financYear.Focus()
         ElseIf BatchNo.Text = "" Then
         Else
+            Dim tYear As String = financYear.Text
             clrForm()
-            ' clrForm has just set financYear to objYear.Financyear, so this filter uses that
+            financYear.Text = tYear
+            ' The year typed before clrForm is put back after it, so this filter uses that
             ' year. Quotes in GoodCode are doubled. Year and batch number go through Val then
             ' CLng, so text like "12a" becomes 12, non-numeric text becomes 0, and values beyond
             ' the Long range throw.
