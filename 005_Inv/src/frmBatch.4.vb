@@ -104,10 +104,10 @@ Partial Friend Class frmBatch
             ' UK_strExpireDate is always taken from the expiry box, even when the production date
             ' option is chosen.
             tmpstr = tmpstr & " , " &
-                                DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(TestDatestr.Text))) & " , '" &
+                                IIf(DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(TestDatestr.Text))) < 0, "Null", DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(TestDatestr.Text)))) & " , '" &
                                 SqlStr(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(TestDatestr.Text))) & "' , " &
                                 IIf(expInvBatch, "'" & SqlStr(ConvertDateToEnglish(Trim(lblLanguage.Text), DateConvert.DtoN(mseExpireDate.Text))) & "'", " Null") & " , " &
-                                DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(mseConstractDate.Text))) & ")"
+                                IIf(DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(mseConstractDate.Text))) < 0, "Null", DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(mseConstractDate.Text)))) & ")"
 
         Else
 
@@ -125,7 +125,7 @@ Partial Friend Class frmBatch
                 "strExpireDate = " & IIf(DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(IIf(opnDate(0).Checked = True, mseExpireDate.Text, mskProductDate.Text)))) < 0, "Null", "'" & SqlStr(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(IIf(opnDate(0).Checked = True, mseExpireDate.Text, mskProductDate.Text)))) & "'") & " , " &
                 "TestDate = " & IIf(DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), TestDatestr.Text)) < 0, "Null", DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), TestDatestr.Text))) & " , " &
                 "TestDatestr = '" & SqlStr(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(TestDatestr.Text))) & "' " & " , " &
-                "UK_strExpireDate = '" & SqlStr(ConvertDateToEnglish(Trim(lblLanguage.Text), DateConvert.DtoN(mseExpireDate.Text))) & "'" &
+                "UK_strExpireDate = " & IIf(DateConvert.DtoN(mseExpireDate.Text) < 0, "Null", "'" & SqlStr(ConvertDateToEnglish(Trim(lblLanguage.Text), DateConvert.DtoN(mseExpireDate.Text))) & "'") &
                 " , ConstractDate = " & IIf(DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(mseConstractDate.Text))) < 0, "Null", DateConvert.DtoN(ConvertDateToFarsi(Trim(lblLanguage.Text), Trim(mseConstractDate.Text)))) &
                 " where GoodCode = '" & SqlStr(Trim(GoodCode.Text)) & "' and financYear = '" & SqlStr(Trim(financYear.Text)) & "' and BatchNo = '" & SqlStr(Trim(BatchNo.Text)) & "'"
 
@@ -138,6 +138,11 @@ Partial Friend Class frmBatch
             ' but the form is still cleared and a new number proposed.
             If JMPUB.SQLLib.ExecuteX(tmpstr, False, 200, False, True, 0, Nothing) < 0 Then
                 GoTo DbErr
+            End If
+            If UpdateSQL <> "" Then
+                If JMPUB.SQLLib.ExecuteX(UpdateSQL, False, 200, False, True, 0, Nothing) < 0 Then
+                    GoTo DbErr
+                End If
             End If
         End If
 
