@@ -15,6 +15,7 @@ Friend Class frmFormula
         Dim r As Integer
         Dim A(5) As String
         Dim j As Short
+        Dim failedIds As New System.Collections.Generic.List(Of Short)
 
         A(0) = "description"
         A(1) = "PreparWeek"
@@ -25,7 +26,7 @@ Friend Class frmFormula
 
         ' Row 0 is the header and the last row is the blank entry row, so neither is saved.
         For i = 1 To fg_I_GoodSource.Rows - 2
-            If NewRow(CShort(Trim(fg_I_GoodSource.get_TextMatrix(i, 6)))) = False Then
+            If CInt(Trim(fg_I_GoodSource.get_TextMatrix(i, 6))) > UBound(NewRow) OrElse NewRow(CShort(Trim(fg_I_GoodSource.get_TextMatrix(i, 6)))) = False Then
 
                 strVaule = " SET "
                 ' ID is left out of the SET list because it is the key in the WHERE clause.
@@ -65,6 +66,10 @@ Friend Class frmFormula
                 Next j
                 cmd = "Insert Into I_GoodSource ( " & Name1 & " )  Values ( " & strVaule & " ) "
                 r = SQLLib.ExecuteX(cmd, False, 200, False, True, 0, Nothing)
+                If r < 0 Then
+                    MsgBox(" ثبت نشد.سطر " & CStr(i))
+                    failedIds.Add(CShort(Trim(fg_I_GoodSource.get_TextMatrix(i, 6))))
+                End If
             End If
         Next i
         cmdSave.Enabled = False
@@ -72,6 +77,10 @@ Friend Class frmFormula
         For j = 0 To 1000
             NewRow(j) = False
         Next j
+        For Each failedId As Short In failedIds
+            NewRow(failedId) = True
+        Next
+        If failedIds.Count > 0 Then cmdSave.Enabled = True
     End Sub
     Private Sub fg_I_GoodSource_KeyDown(ByVal sender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles fg_I_GoodSource.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
