@@ -268,7 +268,7 @@ ErrHandler:
             Exit Sub
         End If
         ' Back and Delete remove the last search character. They do nothing when txtFind is empty.
-        If eventl.KeyChar = Convert.ToChar(System.Windows.Forms.Keys.Back) Or eventl.KeyChar = Convert.ToChar(System.Windows.Forms.Keys.Delete) Then
+        If eventl.KeyChar = Convert.ToChar(System.Windows.Forms.Keys.Back) Or eventl.KeyChar = ChrW(127) Then
             eventl.Handled = True
             If txtFind.TextLength > 0 Then
                 txtFind.Text = txtFind.Text.Remove(txtFind.TextLength - 1, 1)
