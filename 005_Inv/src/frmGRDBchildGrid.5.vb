@@ -331,6 +331,8 @@ Partial Friend Class frmGRDBchildGrid
                             Select Case MsgBox("مشتری " & ds1.Rows(0).Item("DetailAccDesc") & "متعلق به ویزیتور با کد " & ds1.Rows(0).Item("ActArea") & " میباشد برای کسب اطلاعات بیشتر با مدیر سیستم تماس بگیرید.آیا بقیه در خواستها منتقل گردد؟", MsgBoxStyle.YesNo)
                                 Case MsgBoxResult.No
                                     Me.Cursor = Cursors.Default
+                                    Call discon()
+                                    Me.TlbSend.Enabled = True
                                     Exit Sub
                             End Select
                         End If
@@ -367,6 +369,7 @@ Partial Friend Class frmGRDBchildGrid
                     ' Hitting this limit returns at once. Headers sent earlier in the loop stay
                     ' sent and committed, and later ones are not tried.
                     If txtSMS.Length > 1000 Then
+                        Call discon()
                         Me.TlbSend.Enabled = True
                         MsgBox("در خواست شما امکان ارسال پیامکی ندارد لطفا از راه شبکه ارسال کنید")
                         Return
@@ -435,12 +438,15 @@ Partial Friend Class frmGRDBchildGrid
         Catch ex As mCore.SMSSendException
             ' Can't send SMS
             MsgBox(ex.Message, MsgBoxStyle.Critical, "خطا")
+            Call discon()
         Catch cex As mCore.GeneralException
             ' Any other error
             MsgBox(cex.Message, MsgBoxStyle.Critical, "خطا")
+            Call discon()
         Catch ex As Exception
             ' Any other error
             MsgBox(ex.Message, MsgBoxStyle.Critical, "خطا")
+            Call discon()
         End Try
         Me.TlbSend.Enabled = True
         Exit Sub
@@ -456,6 +462,7 @@ GerrHandler: 'Rollback the transaction and dispose the dataset
         If Not IsNothing(dsX) Then dsX.Dispose()
         flg = False
         DevTools.QueryErrors(flg)
+        Call discon()
         Me.TlbSend.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
