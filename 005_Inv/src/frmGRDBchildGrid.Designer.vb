@@ -1341,7 +1341,7 @@ Partial Class frmGRDBchildGrid
         Me.GridView2.OptionsCustomization.AllowQuickHideColumns = False
         Me.GridView2.OptionsCustomization.AllowSort = False
         Me.GridView2.OptionsFind.FindDelay = 200
-        Me.GridView2.OptionsFind.FindFilterColumns = "JGoodName;JGoodCode"
+        Me.GridView2.OptionsFind.FindFilterColumns = "GoodName;GoodCode"
         Me.GridView2.OptionsView.ShowGroupedColumns = True
         Me.GridView2.OptionsView.ShowGroupPanel = False
         '
