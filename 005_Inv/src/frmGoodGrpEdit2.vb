@@ -19,7 +19,7 @@ Friend Class frmGoodGrpEdit2
 		Else
 			' Only state 2 (adding) rejects a code that already exists.
 			If State_ = 2 Then
-                With SQLLib.UseX("GoodGroup", "GCode=" & GCode.Text, Nothing, "", 0, 200, False, 3600)
+                With SQLLib.UseX("GoodGroup2", "GCode=" & GCode.Text, Nothing, "", 0, 200, False, 3600)
                     If .Rows.Count > 0 Then
                         JMPUB.Message.Msg("اين كد قبلا تعريف شده است.كد ديگري را انتخاب كنيد", MsgBoxStyle.OkOnly)
                         Exit Function
@@ -40,7 +40,6 @@ Friend Class frmGoodGrpEdit2
                     GCode.Text = ""
                     GName.Text = ""
                     txtParent.Text = VB.Trim(cNode_.Text)
-                    txtParent.Text = cNode_.Name
                 Case 3
                     ' cNode_.Name is one prefix character followed by the GId, so Mid(..., 2)
                     ' drops the prefix, e.g. "R0" gives "0".
