@@ -240,7 +240,7 @@ Partial Class frmLocationUpdate
         Me.RadBatchSel.Properties.Appearance.Options.UseFont = True
         Me.RadBatchSel.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
         Me.RadBatchSel.Properties.Columns = 1
-        Me.RadBatchSel.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "کلیه مکانهای کالا"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "کلیه مکانهای انبار")})
+        Me.RadBatchSel.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "کلیه مکانهای کالا"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(2, Byte), "کلیه مکانهای انبار")})
         Me.RadBatchSel.Properties.ItemsLayout = DevExpress.XtraEditors.RadioGroupItemsLayout.Column
         Me.RadBatchSel.Size = New System.Drawing.Size(203, 67)
         Me.RadBatchSel.TabIndex = 7
@@ -590,7 +590,7 @@ Partial Class frmLocationUpdate
         Me.RadLcnOrderType.Properties.Appearance.Options.UseFont = True
         Me.RadLcnOrderType.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Simple
         Me.RadLcnOrderType.Properties.Columns = 3
-        Me.RadLcnOrderType.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "به ترتیب تاریخ رسید تحویل "), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "به ترتیب مکان"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "به ترتیب سری کالا"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "به ترتیب تامین کنندگان"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "به ترتیب تاریخ انقضاء"), New DevExpress.XtraEditors.Controls.RadioGroupItem(Nothing, "به ترتیب بچ فروشنده")})
+        Me.RadLcnOrderType.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "به ترتیب تاریخ رسید تحویل "), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(2, Byte), "به ترتیب مکان"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(3, Byte), "به ترتیب سری کالا"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(4, Byte), "به ترتیب تامین کنندگان"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(5, Byte), "به ترتیب تاریخ انقضاء"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(6, Byte), "به ترتیب بچ فروشنده")})
         Me.RadLcnOrderType.Properties.ItemsLayout = DevExpress.XtraEditors.RadioGroupItemsLayout.Column
         Me.RadLcnOrderType.Properties.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.UltraFlat
         Me.RadLcnOrderType.Properties.LookAndFeel.UseWindowsXPTheme = True
