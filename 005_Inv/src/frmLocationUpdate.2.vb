@@ -47,7 +47,7 @@ Partial Friend Class frmLocationUpdate
     End Sub
 
     Private Sub chkStock_CheckStateChanged(eventSender As System.Object, eventArgs As System.EventArgs) Handles chkStock.CheckStateChanged
-        Dim i As Short
+        Dim i As Integer
         Dim k As Boolean = False
         With flxLocationList
             ' Painting is held off while rows are hidden and subtotal rows are added, then turned
