@@ -29,6 +29,7 @@ Partial Friend Class frmLocationUpdate
                 ' Write permission comes from access right 603, read in the form's Load
                 ' handler.
                 If Not UserAcR.IsWrite Then
+                    Cursor = Cursors.Default
                     Message.Msg("اجازه ثبت نداريد", MsgBoxStyle.OkOnly)
                     Exit Sub
                 End If
@@ -119,7 +120,7 @@ Partial Friend Class frmLocationUpdate
 
         ' With no rows there is nothing to choose, so focus moves to the location selector
         ' instead.
-        If flxLocationList.Rows = 0 Then
+        If flxLocationList.Rows <= 1 Then
             MsgBox("لیست مکان خالی است")
             LcnLocationSel.Focus()
             Exit Sub
@@ -128,7 +129,7 @@ Partial Friend Class frmLocationUpdate
             ' The current goods row is always ticked, so it receives the location even if the
             ' user ticked nothing.
             flxGoodList(flxGoodList.Row, 0) = True
-            For g As Integer = 0 To flxGoodList.Rows - 1
+            For g As Integer = flxGoodList.FixedRows To flxGoodList.Rows - 1
                 ' A subtotal row carries no location of its own, so the detail row just below
                 ' it is used instead.
                 xRow = IIf(flxLocationList.IsSubtotal(flxLocationList.Row), flxLocationList.Row + 1, flxLocationList.Row)
