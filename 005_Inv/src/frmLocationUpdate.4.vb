@@ -126,6 +126,7 @@ Partial Friend Class frmLocationUpdate
                 Me.flxGoodList.Left = Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX(Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(flxGoodList.Left) + X - PereviousX)
                 flxGoodList.Width = Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX(Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(flxGoodList.Width) + PereviousX - X)
                 flxLocationList.Width = Microsoft.VisualBasic.Compatibility.VB6.Support.TwipsToPixelsX(Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(flxLocationList.Width) + X - PereviousX)
+                PereviousX = X
             End If
         End If
     End Sub
