@@ -393,6 +393,7 @@ CmdSave_SaveErr2:
     End Sub
 
     Private Sub CmdBarcodePrint_Click(sender As Object, e As EventArgs) Handles CmdBarcodePrint.Click
+        RemoveHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
         AddHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
 
 
@@ -426,6 +427,7 @@ CmdSave_SaveErr2:
 
         BrCodeControl.DrawToBitmap(tBitMap, e.PageBounds)
         e.Graphics.DrawImage(tBitMap, e.PageBounds)
+        tBitMap.Dispose()
         e.HasMorePages = False
     End Sub
     Private Sub CmdPageSetup_Click(sender As Object, e As EventArgs) Handles CmdPageSetup.Click
