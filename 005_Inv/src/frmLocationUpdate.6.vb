@@ -14,7 +14,7 @@ Partial Class frmLocationUpdate
                 flxGoodList.ColSort(3) = C1.Win.C1FlexGrid.Classic.SortSettings.flexSortNumericAscending
                 ' The selected column range decides which keys the Sort below uses, each with its
                 ' own ColSort. Row 1 is the first row so the header row stays in place.
-                flxGoodList.Select(1, 1, flxGoodList.Rows - 1, 2, False)
+                flxGoodList.Select(1, 1, flxGoodList.Rows - 1, 3, False)
             Case 1
                 flxGoodList.ColSort(9) = C1.Win.C1FlexGrid.Classic.SortSettings.flexSortNumericDescending
                 flxGoodList.ColSort(10) = C1.Win.C1FlexGrid.Classic.SortSettings.flexSortNumericDescending
