@@ -71,6 +71,7 @@ Friend Class frmManDashboard
 
         ' Commit happens before OutCall, so the reloaded grid shows the committed state.
         tran.Commit()
+        tran = Nothing
 
         OutCall()
 
@@ -85,7 +86,7 @@ ViewErr:
             End If
         End If
 
-        ' tran is Nothing if BeginTransaction itself failed, so Rollback is skipped.
+        ' tran is Nothing if BeginTransaction itself failed or once committed, so Rollback is skipped.
         If Not tran Is Nothing Then
             tran.Rollback()
         End If
