@@ -335,7 +335,7 @@ err:
 	
 	Private Sub GoodCode_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GoodCode.Leave
         Dim sbMain As frmMain = System.Windows.Forms.Application.OpenForms().Item("frmMain")
-        sbMain.SetsbMain("F2:  جستجو روي شرح كالا") ' نماييش پيام دكمه ديگر
+        sbMain.SetsbMain("")
     End Sub
 	
     Private Sub GoodName_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles GoodName.Enter
@@ -631,8 +631,8 @@ err:
         CanDel = True
         On Error GoTo err
         ei = ExecuteX("Delete From Good Where GoodCode = '" & GoodCode.Text.Replace("'", "''") & "' ")
-        ' Only a negative result stops here. When ExecuteX raises instead, Resume Next arrives
-        ' here with ei still 0.
+        ' Only a negative result stops here. When ExecuteX raises an in-use error, Resume Next
+        ' arrives here with ei still 0. Other errors set ei to -1 so the delete stops here.
         If ei < 0 Then
             Exit Sub
         End If
@@ -667,7 +667,9 @@ err:
                 RecCount = Str(Val(RecCount) + 1)
 
             Case 3426
+                ei = -1
             Case Else
+                ei = -1
                 Msg(Err.Description)
         End Select
         Resume Next
