@@ -74,15 +74,15 @@ Public Class FrmImportRecPayItems
             Str = "SELECT DetailAccCode,DetailAccDesc FROM dbo.A_DetailAccIdent  WHERE DetailAccCode = " & SqlNumber(fgList(J, clDetailCode1))
             tblBaseType = JMPUB.SQLLib.SelectX(Str)
 
-            If tblBaseType.Rows.Count = 0 Then
+            If tblBaseType.Rows.Count = 0 And Not (Val(fgList(J, clDetailCode1) & "") = 0 And tblSaleType.Rows(0)("AccCondition") = 1) Then
                 MsgBox("کد تفصیل ردیف" & J.ToString & " موجود نیست")
                 CheckIdentify = False
                 Exit For
-            Else
+            ElseIf tblBaseType.Rows.Count > 0 Then
                 fgList(J, clDetailAccDesc) = tblBaseType.Rows(0)("DetailAccDesc")
             End If
 
-            If tblBaseType.Rows.Count > 0 And tblSaleType.Rows(0)("AccCondition") = 1 Then
+            If Val(fgList(J, clDetailCode1) & "") <> 0 And tblSaleType.Rows(0)("AccCondition") = 1 Then
                 MsgBox("کد معین ردیف" & J.ToString & " بدون تفصیل می باشد کد تفصیل باید صفر شود")
                 CheckIdentify = False
                 Exit For
@@ -92,7 +92,7 @@ Public Class FrmImportRecPayItems
             mysql = "SELECT AstAccCode,AstAccDesc,AccCondition FROM dbo.A_AstAccIdent WHERE AstAccCode = " & " " & SqlNumber(fgList(J, clMaliatAstCode))
             tblSaleType = JMPUB.SQLLib.SelectX(mysql)
 
-            If tblSaleType.Rows.Count = 0 Then
+            If tblSaleType.Rows.Count = 0 AndAlso Val(fgList(J, clMaliatAstCode) & "") <> 0 Then
                 MsgBox("کد معین ردیف" & J.ToString & " موجود نیست")
                 CheckIdentify = False
                 Exit For
@@ -175,6 +175,7 @@ Public Class FrmImportRecPayItems
         Dim I As Integer
         Dim result As Boolean
         Err.Clear()
+        Try
 
         If RdState.SelectedIndex = 1 Then
             Cursor = Cursors.WaitCursor
@@ -209,13 +210,21 @@ Public Class FrmImportRecPayItems
 
                 fgList.AddItem(I.ToString & "|" & JMPUB.Pub1.objYear.Financyear & "|" &
                                CmbAstCode.SelectedValue.ToString & "|" & CmbAstCode.SelectedValue.ToString & "|0|" &
-                               "0|" & "0|" & "0|" & ExcelGrid(I, 1).ToString & "|" & ExcelGrid(I, 3).ToString & "|0" &
-                               "|0|" & "0|" & ExcelGrid(I, 2).ToString & "|" & CmbAstCode.Text & "|0|" &
+                               "0|" & "0|" & "0|" & "|" & "|0" &
+                               "|0|" & "0|" & "|" & CmbAstCode.Text & "|0|" &
                                "0|" & "0|" & "0")
+                fgList(fgList.Rows - 1, clDetailCode1) = ExcelGrid(I, 1) & ""
+                fgList(fgList.Rows - 1, clRowPrice) = ExcelGrid(I, 3) & ""
+                fgList(fgList.Rows - 1, clDetailAccDesc) = ExcelGrid(I, 2) & ""
             Next
             ExcelGrid.Dispose()
             Cursor = Cursors.Default
         End If
+
+        Finally
+            ExcelGrid.Dispose()
+            Cursor = Cursors.Default
+        End Try
 
     End Sub
 
