@@ -539,10 +539,14 @@ HandleErr:
 
   Private Sub frmAccDefinition_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
     ' Runs every time the form is activated, including when a modal edit dialog closes, so added
-    ' or changed rows appear. Index_Level_1 is never assigned in this class, so group button 0 is
-    ' the one reloaded.
+    ' or changed rows appear. Index_Level_1 keeps the selected group so it is selected again after
+    ' the category reload, which itself reloads group button 0.
+    Index_Level_1 = GrpTypeIndex
     cmdCat_CheckedChanged(cmdCat.Item(Index_Level_0), New System.EventArgs())
-    cmdGrpType_CheckedChanged(cmdGrpType.Item(Index_Level_1), New System.EventArgs())
+    If Index_Level_1 > 0 And Index_Level_1 < cmdGrpType.Count Then
+      cmdGrpType_CheckedChanged(cmdGrpType.Item(Index_Level_1), New System.EventArgs())
+      cmdGrpType.Item(Index_Level_1).Checked = True
+    End If
   End Sub
 
   Private Sub frmAccDefinition_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -609,7 +613,7 @@ HandleErr:
           ' The Handles clause covers only _cmdGrpType_0, so every button created at run time must
           ' be wired up here to reach the same handler.
           AddHandler button.CheckedChanged, AddressOf cmdGrpType_CheckedChanged
-          Me.Controls.Add(button)
+          _cmdGrpType_0.Parent.Controls.Add(button)
           dv.MoveNext()
         Next
         'AddGroupType
@@ -654,7 +658,7 @@ HandleErr:
             End If
           End If
           AddHandler button.CheckedChanged, AddressOf cmdSubGroup_CheckedChanged
-          Me.Controls.Add(button)
+          _cmdSubGroup_0.Parent.Controls.Add(button)
           dv.MoveNext()
         Next
         'AddSubGroup
@@ -748,6 +752,7 @@ No_Rec:
             button.Visible = False
           End If
         Next
+        If cmdGrpType.Count > 1 Then cmdGrpType.RemoveRange(1, cmdGrpType.Count - 1)
       Case 1
     End Select
     For Each button In cmdSubGroup
@@ -757,6 +762,7 @@ No_Rec:
         button.Visible = False
       End If
     Next
+    If cmdSubGroup.Count > 1 Then cmdSubGroup.RemoveRange(1, cmdSubGroup.Count - 1)
   End Sub
 
   ''' <summary>
