@@ -39,7 +39,7 @@ Partial Friend Class frmCompanyLimit
             ' below, and lblDesc(17) is not set here.
             For i = 1 To 17
                 Cmd = "SpecDesc" & CStr(i)
-                If Len(Trim(CStr(rs.Rows(0)(Cmd)))) > 0 And Not IsDBNull(rs.Rows(0)(Cmd)) Then
+                If Len(Trim(NullCheck(rs.Rows(0)(Cmd), ""))) > 0 And Not IsDBNull(rs.Rows(0)(Cmd)) Then
                     lblDesc(i - 1).Text = ":" & Trim(CStr(rs.Rows(0)(Cmd)))
                 Else
                     lblDesc(i - 1).Text = ""
