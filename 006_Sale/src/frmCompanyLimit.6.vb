@@ -70,9 +70,11 @@ Partial Friend Class frmCompanyLimit
             ' put into both statements unquoted, so it must already be numeric.
             str = "delete from CompanyPersonIdent where companyCode = " & CompanyCode.Text
             n = JMPUB.SQLLib.ExecuteX(str)
+            If n < 0 Then Err.Raise(vbObjectError + 1, , JMPUB.SQLLib.SqlErrorDesc)
 
             str = "delete from a_detailAccIdent where detailAccCode = " & CompanyCode.Text
             n = JMPUB.SQLLib.ExecuteX(str)
+            If n < 0 Then Err.Raise(vbObjectError + 1, , JMPUB.SQLLib.SqlErrorDesc)
 
 
             ' n holds only the row count from the second delete.
@@ -87,16 +89,19 @@ Partial Friend Class frmCompanyLimit
         Exit Sub
 
 err_:
-        ' Only 3200 is shown to the user. 3426 and every other number are passed over without a
-        ' message.
+        ' 3200 is shown to the user and 3426 is passed over without a message. Any other number
+        ' is shown with its description and the delete stops.
         Select Case Err.Number
             Case 3200
                 str = "اين كد در سيستم استفاده شده است"
                 JMPUB.Message.Msg(str, MsgBoxStyle.OkOnly)
             Case 3426
+            Case Else
+                JMPUB.Message.Msg(Err.Description, MsgBoxStyle.OkOnly)
+                Exit Sub
         End Select
-        ' Execution continues after the failing statement, so an error in the first delete still
-        ' lets the second delete run.
+        ' For 3200 and 3426, execution continues after the failing statement. A failed delete
+        ' raises its SQL error text, which the Case Else above shows before stopping.
         Resume Next
     End Sub
 
