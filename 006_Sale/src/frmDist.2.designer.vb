@@ -1037,7 +1037,7 @@ Partial Class frmDist
         Me.Sel.Caption = "انتخاب"
         Me.Sel.FieldName = "Sel"
         Me.Sel.Name = "Sel"
-        Me.Sel.UnboundType = DevExpress.Data.UnboundColumnType.DateTime
+        Me.Sel.UnboundType = DevExpress.Data.UnboundColumnType.[Boolean]
         Me.Sel.Visible = True
         '
         'BandedGridColumn1
