@@ -132,7 +132,7 @@ Partial Friend Class frmDist
         Dim errCode As Integer
         Dim fs As New SaveFileDialog()
         Dim FName As String = ""
-        On Error Resume Next
+        On Error GoTo err
         fs.Filter = "Excel files (*.xlsx)|*.xlsx"
         fs.Title = "ذخیره فایل اکسل"
         fs.DefaultExt = "xlsx"
@@ -208,11 +208,13 @@ err:
 
         Dim mStatus As Int16
         ' Index 0 maps to status 1 and index 1 to status 4, matching the two values in the
-        ' CmbCheckStatus lookup. With nothing chosen, mStatus stays 0.
+        ' CmbCheckStatus lookup. With nothing chosen, nothing is applied.
         If CmbStatus.SelectedIndex = 0 Then
             mStatus = 1
         ElseIf CmbStatus.SelectedIndex = 1 Then
             mStatus = 4
+        Else
+            Exit Sub
         End If
 
         For x As Integer = 0 To GV.RowCount - 1
@@ -317,6 +319,7 @@ err:
                 ' When no staff match, the lists keep whatever they held before.
                 If dt.Rows.Count > 0 Then
                     If dt.Rows.Count > 0 Then
+                        ComboSender.Items.Clear()
                         For Each dr As DataRow In dt.Rows
                             Dim itm As DevExpress.XtraEditors.Controls.ComboBoxItem
                             itm = New DevExpress.XtraEditors.Controls.ComboBoxItem(dr("Family"))
@@ -339,6 +342,7 @@ err:
                 dt = SQLLib.SelectX(str)
                 If dt.Rows.Count > 0 Then
                     If dt.Rows.Count > 0 Then
+                        ComboDeliver.Items.Clear()
                         For Each dr As DataRow In dt.Rows
                             Dim itm As DevExpress.XtraEditors.Controls.ComboBoxItem
                             itm = New DevExpress.XtraEditors.Controls.ComboBoxItem(dr("Family"))
@@ -390,7 +394,7 @@ err:
         If GV.RowCount = 0 Then Exit Sub
         If Trim(CmbTahvilD.Text) = "" Then
             MsgBox("تحویل دهنده وارد گردد")
-            MskDistDate.Focus()
+            CmbTahvilD.Focus()
             Exit Sub
         End If
         For x As Integer = 0 To GV.RowCount - 1
@@ -408,7 +412,7 @@ err:
         If GV.RowCount = 0 Then Exit Sub
         If Trim(CmbTahvilG.Text) = "" Then
             MsgBox("تحویل گیرنده وارد گردد")
-            MskDistDate.Focus()
+            CmbTahvilG.Focus()
             Exit Sub
         End If
         For x As Integer = 0 To GV.RowCount - 1
