@@ -199,7 +199,7 @@ Partial Public Class frmFactCreditDays
                                           " dbo.NtoD( (F.FactDate + F.MainCredit  -1)) AS SaresidDateStr,  " &
                                              " F.DetailCode1,F.DetailCode2 ,F.FactPrice, isnull(F.FactpriceB,0) AS FactpriceB,F.FactPrice-isnull(F.FactpriceB,0) AS FactPriceNet,  isnull(RI.RowPrice,0) AS RecPrice,F.FactPrice-isnull(F.FactpriceB,0) -isnull(RI.RowPrice,0) AS MandehPrice,  " &
                                             " F.FactDate + F.MainCredit - {5}  AS TakhirDays,D1.DetailAccDesc AS DetailDesc1 ,ISNULL(RI.BPrice, 0) AS BPrice,  D2.DetailAccDesc AS DetailDesc2,isnull(RI.RowPrice,0) As RowPrice,isnull(RI.CreditDays,0) AS RCreditDays,F.InvCode,I.InvName,  " &
-                                       " Round( Case when F.FactDate + F.MainCredit - {5} < 0 then ((F.FactDate + F.MainCredit - {5}) * " + TakhirPercent + "/ 100) * (F.FactPrice-isnull(F.FactpriceB,0) -RI.RowPrice)  " &
+                                       " Round( Case when F.FactDate + F.MainCredit - {5} < 0 then ((F.FactDate + F.MainCredit - {5}) * " + TakhirPercent + "/ 100) * (F.FactPrice-isnull(F.FactpriceB,0) -isnull(RI.RowPrice,0))  " &
                                        " Else ((F.FactDate + F.MainCredit - {5}) * " + TjilPercent + "/ 100) * (F.FactPrice-isnull(F.FactpriceB,0) -isnull(RI.RowPrice,0)) End ,0) As TakhirTajilPrice  " &
                                          "FROM F_vwFactPriceRem F WITH(NOLOCK)   " &
                                          "LEFT OUTER JOIN A_DetailAccIdent D1 WITH(NOLOCK) ON F.DetailCode1 = D1.DetailAccCode  " &
