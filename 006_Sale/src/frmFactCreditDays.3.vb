@@ -74,8 +74,8 @@ Partial Public Class frmFactCreditDays
         Dim ERR_M As Integer
         Dim dlg As New SaveFileDialog
         Dim FilePath As String = ""
-        ' From here on, a failing statement is skipped, so later errors do not go to PROC_ERR.
-        On Error Resume Next
+        ' From here on, a failing statement goes to PROC_ERR.
+        On Error GoTo PROC_ERR
         ' Specify a file filter and file title
         dlg.Filter = "Excel files (*.xlsx)|*.xlsx"
         dlg.Title = "ذخیره فایل اکسل"
@@ -252,9 +252,9 @@ End Sub
                 extest.ShowPrintDialogOnOpen = True
                 extest.DocumentOptions.Title = "وضعیت فاکتورها"
                 extest.DocumentOptions.Subject = "وضعیت فاکتورها"
-                GridView1.OptionsView.ColumnAutoWidth = False
+                view.OptionsView.ColumnAutoWidth = False
                 view.ExportToPdf(dlg.FileName, extest)
-                GV.OptionsView.ColumnAutoWidth = True
+                view.OptionsView.ColumnAutoWidth = True
             End If
 
             dlg.Dispose()
