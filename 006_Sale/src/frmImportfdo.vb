@@ -15,8 +15,18 @@ Public Class frmImportfdo
         Dim MyC As New OleDb.OleDbConnection(Icnstring)
         Dim Mysql = "select * from [sheet1$]"
         Dim MyCmd As New OleDb.OleDbDataAdapter(Mysql, MyC)
-        MyC.Open()
-        MyCmd.Fill(MyDataTable)
+        Try
+            MyC.Open()
+            MyCmd.Fill(MyDataTable)
+        Catch ex As Exception
+            MyC.Close()
+            MsgBox("فایل انتخاب شده صحیح نمی باشد")
+            Me.Cursor = Cursors.Default
+            Label3.Visible = False
+            cmdImport.Enabled = True
+            ProgressBar1.Visible = False
+            Exit Sub
+        End Try
         MyC.Close()
         ' The sheet must have exactly six columns, and any other shape is rejected before the
         ' stored price list is touched.
@@ -40,13 +50,17 @@ Public Class frmImportfdo
             Tr.Rollback()
             MyC.Close()
             MsgBox("خطا در بازخوانی اطلاعات")
+            Me.Cursor = Cursors.Default
+            Label3.Visible = False
+            cmdImport.Enabled = True
+            ProgressBar1.Visible = False
             Exit Sub
         End If
 
         Dim sql As String = "Insert Into FDO_DrugListPrice( "
         ' Lets the wait label and progress bar repaint before the long loop.
         Application.DoEvents()
-        Dim i As Short
+        Dim i As Integer
         For Each DR In MyDataTable.Rows
             ProgressBar1.Value = i
             ' Rows lacking a name, a nonzero code or price, or a parseable date are skipped
@@ -61,9 +75,19 @@ Public Class frmImportfdo
 
                 ' Single quotes are doubled so text stays inside its SQL literal, and Str writes
                 ' the price with a period as decimal separator.
-                sql = sql & "'" & Replace(Trim(DR(0)), "'", "''") & "','" & Replace(Trim(DR(1)), "'", "''") & "'," & Str(Val(DR(2))) & ",'" & Replace(Replace(DR(3), ".", "13"), "'", "''") & "','" & Replace(Trim(DR(4)), "'", "''") & "','" & Replace(Trim(DR(5)), "'", "''") & "')"
+                sql = sql & "'" & Replace(Trim(DR(0)), "'", "''") & "','" & Replace(Trim(DR(1)), "'", "''") & "'," & Str(Val(DR(2))) & ",'" & Replace(Replace(DR(3), ".", "13"), "'", "''") & "','" & Replace(Trim(Tools.NullCheck(DR(4), "")), "'", "''") & "','" & Replace(Trim(Tools.NullCheck(DR(5), "")), "'", "''") & "')"
 
                 Rt = SQLLib.ExecuteX(sql, False, 200, False, True, 0, Tr)
+                If Rt < 0 Then
+                    Tr.Rollback()
+                    MyC.Close()
+                    MsgBox("خطا در بازخوانی اطلاعات")
+                    Me.Cursor = Cursors.Default
+                    Label3.Visible = False
+                    cmdImport.Enabled = True
+                    ProgressBar1.Visible = False
+                    Exit Sub
+                End If
             End If
 
             i += 1
