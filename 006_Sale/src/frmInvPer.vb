@@ -19,11 +19,18 @@ Friend Class frmInvPer
 	Private Sub InvCode_Valid()
 		
 		Dim dr() As DataRow
+		Dim InvValue As Long
 		InvCode.Text = Trim(InvCode.Text)
 		
 		If Len(InvCode.Text) = 0 Then Exit Sub
 		
-		cond = " InvCode = " & InvCode.Text
+		If Not Long.TryParse(InvCode.Text, InvValue) Then
+			Message.Msg("كد " & InvLabel(varCallType) & " بايستي عددي بزرگتر از صفر باشد", vbOKOnly)
+			InvCode.Focus()
+			Exit Sub
+		End If
+		
+		cond = " InvCode = " & InvValue
 		With SQLLib.UseX("Inventory", cond, Nothing, "InvCode", 0, 200, False, 3600)
 			If .Rows.Count > 0 Then
 				dr = .Select("invType = " & varCallType)
@@ -307,7 +314,7 @@ Friend Class frmInvPer
 			SQLString = SQLString & "DetailCode = " & DetailValue & ","
 			SQLString = SQLString & "SharePer = " & txtSharePer.Text & ","
 			SQLString = SQLString & "VisitorPer = " & txtVisitorPer.Text
-			SQLString = SQLString & " WHERE InvCode = " & .Current("InvCode")
+			SQLString = SQLString & " WHERE InvCode = " & rsI.Rows(0)("InvCode")
 			On Error Resume Next
 			RC = SQLLib.ExecuteX(SQLString, False, 200, False, True, 0, Nothing)
 			If RC < 0 Then Exit Sub
@@ -392,7 +399,7 @@ EventExitFunc:
 		cmdSave.Enabled = True
 	End Sub
 	
-	Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAddress2.TextChanged, txtSharePer.TextChanged, txtTel.TextChanged
+	Private Sub TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAddress2.TextChanged, txtSharePer.TextChanged, txtTel.TextChanged, txtVisitorPer.TextChanged
 		cmdSave.Enabled = True
 	End Sub
 End Class
