@@ -111,6 +111,7 @@ Friend Class frmMakeFDODisk
             Exit Sub
         End If
         ' Output mode replaces any existing file. File number 1 is also used by OpenFile.
+        On Error GoTo Ers
         FileOpen(1, FullName, OpenMode.Output)
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ProgressBar1.Visible = True
@@ -178,7 +179,7 @@ Friend Class frmMakeFDODisk
         FileClose(1)
         Exit Sub
 Ers:
-        MsgBox(Err.Number & "  " & Err.Description)
+        If Err.Number <> 0 Then MsgBox(Err.Number & "  " & Err.Description)
         ProgressBar1.Visible = False
         Me.Cursor = System.Windows.Forms.Cursors.Default : FileClose(1) : FileClose(2)
         m_saveText.Enabled = True
