@@ -5,7 +5,7 @@ Imports JMPUB.Tools
 Friend Class frmModAccGroup
     Inherits DevExpress.XtraEditors.XtraForm
 	''' <summary>
-	''' Dialog mode, set by outcall. It picks an Insert or an Update at save.
+	''' Dialog mode, set by outcall and switched to edit when FillForm loads a row. It picks an Insert or an Update at save.
 	''' </summary>
 	Dim st1 As enmAccTreeComState
 	''' <summary>
@@ -129,6 +129,7 @@ UndoDbWork:
                 Option3.Checked = True
             End If
             txtGrpCode.Enabled = False
+            st1 = enmAccTreeComState.enmEdit
         Else
             txtGrpCode.Enabled = True
         End If
