@@ -196,7 +196,10 @@ CmdSaveErr:
     Private Sub txtAstAccCode_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtAstAccCode.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
         ' Re-reads the typed code so an existing account's values replace the blank fields.
-        If Trim(txtAstAccCode.Text) <> "" Then Call FillForm(CInt(Trim(txtAstAccCode.Text)))
+        If Trim(txtAstAccCode.Text) <> "" Then
+            Call FillForm(CInt(Trim(txtAstAccCode.Text)))
+            If st1 = 0 And Not txtAstAccCode.Enabled Then st1 = CType(1, enmAccTreeComState)
+        End If
         eventArgs.Cancel = Cancel
     End Sub
     Private Sub txtAstAccDesc_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
