@@ -129,6 +129,9 @@ ShowErr:
                 If ParGrp <> .Rows(0).Item("subGrpCode") Then
                     MsgBox("مغايرت كد وارد شده با زير گروه انتخابي")
                     cmdSave.Enabled = False
+                Else
+                    ' The record exists in this subgroup, so saving updates it.
+                    st1 = CType(1, JMPUB.Pub1.enmAccTreeComState)
                 End If
                 txtTotalAccCode.Text = (CStr(TotalAccCode))
                 txtTotalAccDesc.Text = .Rows(0).Item("TotalAccDesc")
