@@ -48,8 +48,10 @@ Friend Class frmMultiChap
         VSFlexGrid1.RowHeight(0) = 450
 
         ' The first layout starts ticked and becomes the choice, so OK without a click prints it.
-        VSFlexGrid1.TextMatrix(1, 1) = True
-        Dsc_Srch.glbintChapFile = RTrim(VSFlexGrid1.TextMatrix(1, 3))
+        If VSFlexGrid1.Rows > 1 Then
+            VSFlexGrid1.TextMatrix(1, 1) = True
+            Dsc_Srch.glbintChapFile = RTrim(VSFlexGrid1.TextMatrix(1, 3))
+        End If
         VSFlexGrid1.ColHidden(3) = True
 ExitHandler:
         Exit Sub
