@@ -20,6 +20,7 @@ Friend Class frmPersonelSets
     Dim Str1, Str2, Str3, Str4, Str5 As String
     Dim IsChanged As Boolean
     Dim PrsID As String
+    Dim PrsRow As Integer = -1
     Private Sub DBCombo1_Change()
 
     End Sub
@@ -69,6 +70,7 @@ Friend Class frmPersonelSets
             ' edits to it then go through AfterRowColChange instead of here.
             vsfSetsPersonels.Rows = vsfSetsPersonels.Rows + 1
             JMPUB.SQLLib.ExecuteX(Str5, False, 200, False, True, 0, Nothing)
+            IsChanged = False
         End If
     End Sub
 
@@ -131,8 +133,16 @@ Friend Class frmPersonelSets
 
     Private Sub vsfSetsPersonels_AfterEdit(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.RowColEventArgs) Handles vsfSetsPersonels.AfterEdit
         ' LoadDesc runs first so that an invalid ID is already cleared when CmdWrite reads it.
+        Dim Typed As String = vsfSetsPersonels.TextMatrix(eventArgs.Row, eventArgs.Col)
         LoadDesc(eventArgs.Row, eventArgs.Col)
-        If eventArgs.Row = vsfSetsPersonels.Rows - 1 Then Call CmdWrite_Click()
+        If eventArgs.Row = vsfSetsPersonels.Rows - 1 Then
+            ' A numeric ID that LoadDesc cleared was unknown and has already been reported there.
+            If IsNumeric(Typed) And vsfSetsPersonels.TextMatrix(eventArgs.Row, ColPersonID) = "" Then
+                IsChanged = False
+                Exit Sub
+            End If
+            Call CmdWrite_Click()
+        End If
     End Sub
 
     Private Sub vsfSetsPersonels_AfterRowColChange(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.RangeEventArgs) Handles vsfSetsPersonels.AfterRowColChange
@@ -141,6 +151,9 @@ Friend Class frmPersonelSets
         ' CmdWrite handles.
         If Not IsNumeric(Str1) And eventArgs.NewRange.r1 <> eventArgs.OldRange.r1 And eventArgs.OldRange.r1 <> vsfSetsPersonels.Rows - 1 Then
             MsgBox("كد رابط بايد يك مقدار عددي باشد")
+            If IsChanged And IsNumeric(PrsID) Then
+                JMPUB.SQLLib.ExecuteX("Update CompanyPersonels Set SetID = Null where PersonID = " & PrsID, False, 200, False, True, 0, Nothing)
+            End If
             vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 1) = ""
             vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 2) = ""
             vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 3) = ""
@@ -155,6 +168,9 @@ Friend Class frmPersonelSets
             Str2 = vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 2)
             Str3 = vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 3)
             Str4 = vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 4)
+            If IsNumeric(PrsID) And PrsID <> Str1 Then
+                JMPUB.SQLLib.ExecuteX("Update CompanyPersonels Set SetID = Null where PersonID = " & PrsID, False, 200, False, True, 0, Nothing)
+            End If
             Str5 = "UpDate CompanyPersonels set SetID = " & Me.dbcSets.SelectedValue
             Str5 = Str5 & " where PersonId = " & Str1
             JMPUB.SQLLib.ExecuteX(Str5, False, 200, False, True, 0, Nothing)
@@ -174,7 +190,12 @@ Friend Class frmPersonelSets
     End Sub
 
     Private Sub vsfSetsPersonels_StartEdit(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.RowColEventArgs) Handles vsfSetsPersonels.StartEdit
-        PrsID = vsfSetsPersonels.TextMatrix(eventArgs.Row, 1)
+        ' Keeps the ID the row had before its first unsaved edit, so the person it replaces leaves
+        ' the set.
+        If Not IsChanged Or eventArgs.Row <> PrsRow Then
+            PrsID = vsfSetsPersonels.TextMatrix(eventArgs.Row, 1)
+            PrsRow = eventArgs.Row
+        End If
         IsChanged = True
     End Sub
 
