@@ -9,6 +9,7 @@ Friend Class frmSetIntroduction
 	Dim Str5 As String
 	Dim IsChanged As Boolean
 	Dim SetID As String
+	Dim SetRow As Integer = -1
     Private Sub cmdDel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDel.Click
         Dim DelID As String = SqlNumber(vsfCompanySets.TextMatrix(vsfCompanySets.Row, 1))
         ' A non-numeric code in the selected row deletes nothing, but the grid is still reloaded.
@@ -106,7 +107,10 @@ Friend Class frmSetIntroduction
     Private Sub vsfCompanySets_StartEdit(ByVal sender As Object, ByVal EventArgs As C1.Win.C1FlexGrid.RowColEventArgs) Handles vsfCompanySets.StartEdit
         ' Keeps the code as it was before the edit, so the UPDATE's WHERE still finds the stored
         ' row when the code itself is changed.
-        SetID = vsfCompanySets.TextMatrix(EventArgs.Row, 1)
+        If Not IsChanged OrElse EventArgs.Row <> SetRow Then
+            SetID = vsfCompanySets.TextMatrix(EventArgs.Row, 1)
+            SetRow = EventArgs.Row
+        End If
         IsChanged = True
 
     End Sub
