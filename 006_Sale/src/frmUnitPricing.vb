@@ -265,9 +265,9 @@ EH2:
                 .Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
                 .AutoSize(0, .Cols - 1)
             End With
-            temp = CShort(flxCredit.get_TextMatrix(1, 8))
+            If Not Short.TryParse(flxCredit.get_TextMatrix(1, 8), temp) Then temp = 0
             For i = flxCredit.Rows - 1 To 1 Step -1
-                If temp <> flxCredit.get_TextMatrix(i, 8) Then
+                If flxCredit.get_TextMatrix(1, 8) <> flxCredit.get_TextMatrix(i, 8) Then
                     flagDifFee = True
                 End If
             Next i
@@ -394,8 +394,8 @@ EH2:
 
         With flxCredit
             For i = 1 To .Rows - 1
-                useDB = True
                 Tr1 = MyCn.BeginTransaction
+                useDB = True
                 If .get_TextMatrix(i, clFee) <> .get_TextMatrix(i, cloldFee) Then
                     If Not IsNumeric(.get_TextMatrix(i, clFee)) Then GoTo EH1
 
@@ -435,6 +435,12 @@ EH:
                 PushErr("CmdSave: Unknown Error! ", intLevel)
             End If
         End If
+        If useDB AndAlso Tr1 IsNot Nothing Then
+            useDB = False
+            Tr1.Rollback()
+        End If
+        DevTools.QueryErrors(False)
+        Cursor = System.Windows.Forms.Cursors.Default
         Exit Sub
 EH1:
         If useDB Then
