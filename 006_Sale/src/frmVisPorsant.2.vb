@@ -152,7 +152,7 @@ Partial Public Class frmVisPorsant
         If Val(txtholidays.Text) = 0 Then
             Msg = "تعداد روز تعطیل مشخص گردد"
             Message.Msg(Msg, MsgBoxStyle.OkOnly)
-            txtRDBaseNo.Focus()
+            txtholidays.Focus()
             Exit Sub
         End If
 
@@ -302,21 +302,16 @@ Partial Public Class frmVisPorsant
 
         TTrans = Pub1.MyCn.BeginTransaction
 
-        ' This delete commits on its own and each row below commits in its own transaction, so a
-        ' failure at some row leaves the old rows gone, earlier new rows stored, and the rollback
-        ' covering only the failing row.
+        ' This delete and every row below share one transaction that commits after the last row,
+        ' so a failure at any point rolls back the delete and all inserted rows.
         Strsql = String.Format("DeLete FROM dbo.B_BuzPardakhteVis WHERE FinancYear='{0}' and RDBaseNo ={1} ", SqlText(txtFinancyear.Text), SqlNumber(txtRDBaseNo.Text))
         Rstr = SQLLib.ExecuteX(Strsql, False, 200, False, False, MyError + 1, TTrans)
         If Rstr < -1 Then
             GoTo Err_Save
         End If
 
-        TTrans.Commit()
-
         ' Every row the view lists is written, not only the selected ones.
         For Ic As Integer = 0 To GV.RowCount - 1
-
-            TTrans = Pub1.MyCn.BeginTransaction
 
             ' The placeholders {0} to {51} map one to one onto the arguments below in column
             ' order, so adding a column means shifting every later index.
@@ -354,8 +349,8 @@ Partial Public Class frmVisPorsant
             If Rstr < -1 Then
                 GoTo Err_Save
             End If
-            TTrans.Commit()
         Next
+        TTrans.Commit()
 
 
         Msg = ".ثبت انجام شد"
