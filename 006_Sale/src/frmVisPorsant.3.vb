@@ -40,9 +40,9 @@ Partial Public Class frmVisPorsant
             GV.CopyToClipboard()
         End If
         If e.Button.Properties.Caption = "Paste" Then
-            ' Slots are indexed by column position, so the grid must have at most 23 columns. Each
+            ' Slots are indexed by column position, with one slot for each grid column. Each
             ' slot holds the field name of a column that was read-only before the paste.
-            Dim FieldName(22) As String
+            Dim FieldName(GV.Columns.Count - 1) As String
             For i As Integer = 0 To GV.Columns.Count - 1
                 ' Read-only columns are made writable for the paste, because pasting cannot fill
                 ' read-only cells.
@@ -85,7 +85,9 @@ Partial Public Class frmVisPorsant
             ' rounded to whole days. For example, 3,000,000 / 100,000 gives 30. Math.Round rounds
             ' halves to even, so 2.5 becomes 2. This relies on both column summaries already being
             ' computed.
-            e.TotalValue = Math.Round(GV.Columns("EstemhalPrice").SummaryItem.SummaryValue / GV.Columns("SalePrice").SummaryItem.SummaryValue, 0)
+            If NullCheck(GV.Columns("SalePrice").SummaryItem.SummaryValue, 0) <> 0 Then
+                e.TotalValue = Math.Round(GV.Columns("EstemhalPrice").SummaryItem.SummaryValue / GV.Columns("SalePrice").SummaryItem.SummaryValue, 0)
+            End If
         End If
     End Sub
 
@@ -94,9 +96,8 @@ Partial Public Class frmVisPorsant
         Dim ErrNo As Integer
         Dim savedia As SaveFileDialog = New SaveFileDialog
         Dim filename As String = ""
-        ' From here on, errors fall through to the next line, so the handler below only covers the
-        ' lines above.
-        On Error Resume Next
+        ' From here on, errors also go to the handler below.
+        On Error GoTo Err_Renamed
         savedia.Filter = "Excel files (*.xlsx)|*.xlsx"
         savedia.Title = "ذخیره فایل اکسل"
         savedia.DefaultExt = "xlsx"
