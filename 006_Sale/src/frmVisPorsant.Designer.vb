@@ -475,7 +475,7 @@ Partial Class frmVisPorsant
         Me.TileViewColumn4.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[False]
         Me.TileViewColumn4.OptionsEditForm.Caption = "مارژین"
         Me.TileViewColumn4.ShowUnboundExpressionMenu = True
-        Me.TileViewColumn4.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "SaleAmount", "{0:N0}")})
+        Me.TileViewColumn4.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PSalePrice", "{0:N0}")})
         Me.TileViewColumn4.Visible = True
         Me.TileViewColumn4.Width = 22
         '
@@ -496,7 +496,7 @@ Partial Class frmVisPorsant
         Me.TileViewColumn7.OptionsColumn.ReadOnly = True
         Me.TileViewColumn7.OptionsEditForm.Caption = "چکها"
         Me.TileViewColumn7.OptionsEditForm.Visible = DevExpress.Utils.DefaultBoolean.[True]
-        Me.TileViewColumn7.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "SalePrice", "{0:N0}")})
+        Me.TileViewColumn7.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "RPrice", "{0:N0}")})
         Me.TileViewColumn7.Visible = True
         Me.TileViewColumn7.Width = 36
         '
@@ -522,7 +522,7 @@ Partial Class frmVisPorsant
         Me.TileViewColumn18.FieldName = "PRecPrice"
         Me.TileViewColumn18.Name = "TileViewColumn18"
         Me.TileViewColumn18.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[False]
-        Me.TileViewColumn18.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "JAmount", "{0:N0}")})
+        Me.TileViewColumn18.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PRecPrice", "{0:N0}")})
         Me.TileViewColumn18.Visible = True
         Me.TileViewColumn18.Width = 35
         '
@@ -536,7 +536,7 @@ Partial Class frmVisPorsant
         Me.TileViewColumn19.FieldName = "PaPrice"
         Me.TileViewColumn19.Name = "TileViewColumn19"
         Me.TileViewColumn19.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[False]
-        Me.TileViewColumn19.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "JPrice", "{0:N0}")})
+        Me.TileViewColumn19.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PaPrice", "{0:N0}")})
         Me.TileViewColumn19.Visible = True
         Me.TileViewColumn19.Width = 84
         '
@@ -621,7 +621,7 @@ Partial Class frmVisPorsant
         Me.TileViewColumn9.OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.[False]
         Me.TileViewColumn9.OptionsEditForm.Caption = "پرسنل"
         Me.TileViewColumn9.OptionsEditForm.Visible = DevExpress.Utils.DefaultBoolean.[True]
-        Me.TileViewColumn9.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "TakhPrice", "{0:N0}")})
+        Me.TileViewColumn9.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "PCustCarePrice", "{0:N0}")})
         Me.TileViewColumn9.Visible = True
         Me.TileViewColumn9.Width = 47
         '
