@@ -280,6 +280,13 @@ Friend Class frmdetailgroupGoodFee
 		Dim txt As String
 		Dim ret As Integer
 
+		If Groupcode.Enabled Then RetdetailGroup(Groupcode, GroupName)
+		If Len(Trim(Groupcode.Text)) = 0 Then
+			Msg("کدگروه راوارد کنيد")
+			Groupcode.Focus()
+			Exit Sub
+		End If
+
 		If Len(Trim(GoodCode.Text)) = 0 Then
 			Msg("کدکالاراوارد کنيد")
 			GoodCode.Focus()
@@ -287,7 +294,7 @@ Friend Class frmdetailgroupGoodFee
 		End If
 
 		' The text is converted to a number for the comparison, so a price of zero is rejected.
-		If Fee.Text = 0 Then
+		If Not IsNumeric(Fee.Text) OrElse CDbl(Fee.Text) = 0 Then
 			Msg("نرخ کالاراواردکنيد")
 			Fee.Focus()
 			Exit Sub
@@ -303,16 +310,6 @@ Friend Class frmdetailgroupGoodFee
 		With adcDetailGroupGoodFeeSource
 			' No row for this group and good means insert; otherwise the price is updated.
 			If db1.Rows.Count = 0 Then
-				RecCount = Str(Val(RecCount) + 1)
-
-				cmdDel.Enabled = True
-				adcDetailGroupGoodFee.Visible = True
-				Groupcode.Enabled = False
-				GoodCode.Enabled = False
-
-				Me.Height = CInt(VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.FromPixelsY(adcDetailGroupGoodFee.Height, VB6.ScaleMode.Characters)))
-				cmdIns.Text = "اضافه"
-
 				txt = "INSERT INTO G_DetailGroupGoodfee(GroupId , GoodCode , Fee) " & _
 				" Values( '" & Str(GroupId) & "' , '" & Replace(GoodCode.Text, "'", "''") & "' , '" & Str(CDbl(Fee.Text)) & "' )"
 				ret = ExecuteX(txt)
@@ -320,14 +317,24 @@ Friend Class frmdetailgroupGoodFee
 					MsgBox("ذخيره نشددوباره سعي کنيد")
 
 				Else
+					RecCount = Str(Val(RecCount) + 1)
+
+					cmdDel.Enabled = True
+					adcDetailGroupGoodFee.Visible = True
+					Groupcode.Enabled = False
+					GoodCode.Enabled = False
+
+					Me.Height = CInt(VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.FromPixelsY(adcDetailGroupGoodFee.Height, VB6.ScaleMode.Characters)))
+					cmdIns.Text = "اضافه"
+
 					' The whole table is reloaded so the new row can be browsed.
 					adcDetailGroupGoodFeeSource.DataSource = UseX("G_DetailGroupGoodfee")
 				End If
 
 			Else
-				' The bound row gets the new price first, so ResetBindings shows it without a
-				' reload.
-				.Current("Fee") = Fee.Text
+				' In browse mode the bound row gets the new price first, so ResetBindings shows it
+				' without a reload.
+				If cmdIns.Text = "اضافه" Then .Current("Fee") = Fee.Text
 				txt = "UPDATE G_DetailGroupGoodfee SET Fee =" & Str(CDbl(Fee.Text)) & " WHERE groupId =" & db1.Rows(0).Item("groupId") & " AND  goodCode ='" & Replace(db1.Rows(0).Item("goodCode").ToString(), "'", "''") & "'"
 				ret = ExecuteX(txt)
 				If ret < 0 Then
@@ -441,7 +448,7 @@ Friend Class frmdetailgroupGoodFee
 cginameerror:
 		Select Case Err.Number
 			' This code returns False, so the caller rolls back. Any other error shows a message
-			' and resumes at the next line.
+			' and also returns False.
 			Case -2147217900
 				Deleteins = False
 				Msg("اين كد در سيستم استفاده شده است")
@@ -450,6 +457,7 @@ cginameerror:
 
 			Case Else
 				MsgBox(" Error " & Str(Err.Number) & "Occured.")
+				Exit Function
 		End Select
 		Resume Next
 
