@@ -99,7 +99,7 @@ Friend Class frmreportview
         If caption <> "" Then Me.Text = caption
         Application.DoEvents()
         Me.Cursor = Cursors.Default
-        txtMessageShow.Visible = False
+        txtMessageShow.Visible = (SData.Rows.Count = 0)
         ChartControl1.AutoBindingSettingsEnabled = True
         L = New DevExpress.XtraCharts.ChartTitle()
         L.Text = reportTitle
@@ -163,7 +163,7 @@ errlabel:
         SaveFileDialog1.Title = title
         SaveFileDialog1.DefaultExt = exportFormat
         SaveFileDialog1.OverwritePrompt = True
-        SaveFileDialog1.InitialDirectory = "%userprofile%\My Documents"
+        SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         SaveFileDialog1.RestoreDirectory = True
         If (SaveFileDialog1.ShowDialog() = DialogResult.OK) Then
             FileName = SaveFileDialog1.FileName
@@ -177,15 +177,16 @@ errlabel:
                 ' CompositeLinkChart holds the grid. Given the order passed to AddRange below, the
                 ' export puts the grid first, then a page break, then the chart.
                 CompositeLinkGrid.Component = ChartControl1
+                RemoveHandler pageBreakLink.CreateDetailArea, AddressOf pageBreakLink_CreateDetailArea
                 AddHandler pageBreakLink.CreateDetailArea, AddressOf pageBreakLink_CreateDetailArea
                 CompositeLinkChart.Component = viewGrid
                 compositeLnk.Links.AddRange(New Object() {CompositeLinkChart, pageBreakLink, CompositeLinkGrid})
 
-                compositeLnk.CreateDocument(printingSystem1)
                 compositeLnk.Margins.Left = 5
                 compositeLnk.Margins.Right = 5
                 compositeLnk.PaperKind = PaperKind.A3
                 compositeLnk.Landscape = True
+                compositeLnk.CreateDocument(printingSystem1)
                 Try
                     ' exportFormat must be one of these exact uppercase strings. Any other value
                     ' writes no file.
@@ -229,8 +230,8 @@ errlabel:
                 compositeLnk.Dispose()
 
             End If
-            SaveFileDialog1.Dispose()
         End If
+        SaveFileDialog1.Dispose()
     End Sub
     Private Sub ExpHTMLMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExpHTMLMenuItem.Click
 
@@ -295,7 +296,7 @@ errlabel:
         Dim FileName As String
         Dim SaveFileDialog1 As New SaveFileDialog
         ' Once this is set, any failure moves on to the next statement. The dialog is therefore
-        ' still disposed, and no error reaches the user.
+        ' still disposed, and a failed save is reported from Err after the save.
         On Error Resume Next
         SaveFileDialog1.Filter = filter
         SaveFileDialog1.Title = title
@@ -308,8 +309,10 @@ errlabel:
             If FileName <> "" Then
                 Dim oldCursor As Cursor = Cursor.Current
                 Cursor.Current = Cursors.WaitCursor
+                Err.Clear()
                 viewGrid.SaveLayoutToXml(FileName, DevExpress.Utils.OptionsLayoutBase.FullLayout)
                 Cursor.Current = oldCursor
+                If Err.Number <> 0 Then MsgBox(Err.Description)
 
             End If
         End If
@@ -332,7 +335,21 @@ errlabel:
             If FileName <> "" Then
                 Dim oldCursor As Cursor = Cursor.Current
                 Cursor.Current = Cursors.WaitCursor
+                Dim oldLayout As New MemoryStream()
+                viewGrid.SaveLayoutToStream(oldLayout, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+                ' Fields are removed first, so the file's field list replaces the current fields instead
+                ' of being merged with them. If the file cannot be read, the earlier layout is put back.
+                viewGrid.Fields.Clear()
+                Err.Clear()
                 viewGrid.RestoreLayoutFromXml(FileName, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+                If Err.Number <> 0 Then
+                    Dim loadError As String = Err.Description
+                    viewGrid.Fields.Clear()
+                    oldLayout.Seek(0, SeekOrigin.Begin)
+                    viewGrid.RestoreLayoutFromStream(oldLayout, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+                    MsgBox(loadError)
+                End If
+                oldLayout.Dispose()
                 Cursor.Current = oldCursor
 
             End If
@@ -376,6 +393,8 @@ errlabel:
         l.ShowPreviewDialog()
         ' ShowPreviewDialog is modal, so Release runs only after the preview is closed.
         cp.Release()
+        l.PrintingSystem.Dispose()
+        l.Dispose()
 
     End Sub
     Private Sub l_CreateDetailArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
@@ -434,9 +453,8 @@ errlabel:
     End Sub
 
     Private Sub TlspLoadFile_Click(sender As System.Object, e As System.EventArgs) Handles TlspLoadFile.Click
-        ' Fields are removed first, so the file's field list replaces the current fields instead
-        ' of being merged with them.
-        viewGrid.Fields.Clear()
+        ' LoadTo removes the current fields once a file is chosen, so the file's field list
+        ' replaces them instead of being merged with them.
         LoadTo("XML Document", "XML Documents|*.xml", "XML")
     End Sub
 
