@@ -43,7 +43,7 @@ Partial Friend Class frmAccObservView
 	Dim TmpTcost As String
 	Dim Rand As Short
 	Dim _pdtype As Short
-	Dim DocType As Short
+	Dim DocType As Short = -1
 	Dim sodzian As Short
 	Dim firstdoc As Short
 	Dim Enddoc As Short
@@ -168,7 +168,7 @@ Partial Friend Class frmAccObservView
 	End Sub
 	Private Sub frmAccObservView_Load(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		' For Initializing--------------------------
-        Pub1.SendReportGenerator_DocType = -1
+        Pub1.SendReportGenerator_DocType = DocType
         Pub1.state = 1
         ExitForm = False
 
