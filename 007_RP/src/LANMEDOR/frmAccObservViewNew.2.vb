@@ -463,8 +463,8 @@ Partial Friend Class frmAccObservViewNew
 
         Dim FName As String
         Dim fileXX As New SaveFileDialog
-        ' From here on, run-time errors are ignored. A failed export leaves no message, and the
-        ' cursor is still restored.
+        ' From here on, run-time errors do not stop the method. A failed export shows its error
+        ' message, and the cursor is still restored.
         On Error Resume Next
         fileXX.Filter = filter
         fileXX.Title = title
@@ -480,8 +480,10 @@ Partial Friend Class frmAccObservViewNew
             Dim oldCursor As Cursor = Cursor.Current
             Cursor.Current = Cursors.WaitCursor
             ' Export writes the view as displayed, including its unbound running-balance columns.
+            Err.Clear()
             Me.AllTotalPageView.ExportToXlsx(FName)
             Cursor.Current = oldCursor
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
             fileXX.Dispose()
         End If
 
