@@ -54,12 +54,12 @@ Partial Friend Class frmAccObservViewNew
         If KeyCode = 13 Then
             If Len(Trim(SDocDate.Text)) = 0 Then
                 Msg = "تاريخ ابتداراواردكنيد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 SDocDate.Focus() : Exit Sub
             End If
             If Len(EDocDate.Text) = 0 Then
                 Msg = "تاريخ انتهاراواردكنيد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 EDocDate.Focus() : Exit Sub
             End If
 
@@ -68,18 +68,18 @@ Partial Friend Class frmAccObservViewNew
             icheck = DateConvert.DtoN(SDocDate.Text)
             If icheck < 0 Then
                 Msg = "تاريخ ابتداصحيح نيست"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 SDocDate.Focus() : Exit Sub
             End If
             ichecke = DateConvert.DtoN(EDocDate.Text)
             If ichecke < 0 Then
                 Msg = "تاريخ انتهاصحيح نيست"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 EDocDate.Focus() : Exit Sub
             End If
             If icheck > ichecke Then
                 Msg = "تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 EDocDate.Focus() : Exit Sub
             End If
 
@@ -107,22 +107,22 @@ Partial Friend Class frmAccObservViewNew
             ' Val turns non-numeric text into 0, so these checks compare numbers, not strings.
             If Val(FromTotal.Text) > Val(ToTotal.Text) Then
                 Msg = "شماره حساب کل ابتدابايدازشماره حساب کل انتها كوچكترباشد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 FromTotal.Focus() : Me.Cursor = Cursors.Default : Exit Sub
             End If
             If Val(FromAsstant.Text) > Val(ToAsstant.Text) Then
                 Msg = "شماره حساب معين ابتدابايدازشماره حساب معين انتها كوچكترباشد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 FromAsstant.Focus() : Me.Cursor = Cursors.Default : Exit Sub
             End If
             If Val(FromDetail.Text) > Val(ToDetail.Text) Then
                 Msg = "شماره حساب تفصيل ابتدابايد ازشماره حساب تفصيل انتها كوچكترباشد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 FromDetail.Focus() : Me.Cursor = Cursors.Default : Exit Sub
             End If
             If Val(FromCost.Text) > Val(ToCost.Text) Then
                 Msg = "شماره مرکز فعالیت ابتدابايد ازشماره مرکز فعالیت انتها كوچكترباشد"
-                JMPUB.Message.Msg(Msg, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation)
                 FromCost.Focus() : Me.Cursor = Cursors.Default : Exit Sub
             End If
 
