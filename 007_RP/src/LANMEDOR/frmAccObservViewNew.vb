@@ -23,7 +23,7 @@ Partial Friend Class frmAccObservViewNew
         On Error Resume Next
         Dim DT As DataTable
         DevTools.MoveHandleKey((KeyCode))
-        If KeyCode <> 13 Then Exit Sub
+        If KeyCode <> 13 Then Cursor = Cursors.Default : Exit Sub
         If _ssdoctype_0.Checked = True Then Optcod = -1 Else Optcod = 0
         Dim ln As String = ""
         Dim select_cmd As String = String.Format(" SELECT   A.FinancYear, CASE WHEN {0}=1 THEN  A.TotalAccCode  WHEN {0}=2 THEN A.AstAccCode  WHEN {0}=3 THEN A.DetailAccCode WHEN {0}=4 THEN A.DetailAccCode2 WHEN {0}=5 THEN A.DetailAccCode3 ELSE A.DetailAccCode3 END AS TotalCode, " & _
@@ -58,22 +58,25 @@ Partial Friend Class frmAccObservViewNew
             ToCost.Text = TmpTcost
         End If
 
-        SDocDate.Text = JMPUB.DateConvert.NtoD(Convert.ToInt32(DT.Compute("min([DocDate])", String.Empty)))
-        EDocDate.Text = JMPUB.DateConvert.NtoD(Convert.ToInt32(DT.Compute("max([DocDate])", String.Empty)))
-        FinancYear.Text = DT.Compute("max([FinancYear])", String.Empty).ToString
-        If _pdtype = 1 Then
-            FromTotal.Value = DT.Compute("min([TotalCode])", String.Empty).ToString
-            ToTotal.Value = DT.Compute("max([TotalCode])", String.Empty).ToString
-        ElseIf _pdtype = 2 Then
-            FromAsstant.Value = DT.Compute("min([TotalCode])", String.Empty).ToString
-            ToAsstant.Value = DT.Compute("max([TotalCode])", String.Empty).ToString
-        ElseIf _pdtype = 3 Then
-            FromDetail.Text = DT.Compute("min([TotalCode])", String.Empty).ToString
-            ToDetail.Text = DT.Compute("max([TotalCode])", String.Empty).ToString
-        ElseIf _pdtype = 4 Then
-            FromCost.Text = DT.Compute("min([TotalCode])", String.Empty).ToString
-            ToCost.Text = DT.Compute("max([TotalCode])", String.Empty).ToString
-        Else
+        ' With no rows, the dates and ranges keep the defaults set above.
+        If DT.Rows.Count > 0 Then
+            SDocDate.Text = JMPUB.DateConvert.NtoD(Convert.ToInt32(DT.Compute("min([DocDate])", String.Empty)))
+            EDocDate.Text = JMPUB.DateConvert.NtoD(Convert.ToInt32(DT.Compute("max([DocDate])", String.Empty)))
+            FinancYear.Text = DT.Compute("max([FinancYear])", String.Empty).ToString
+            If _pdtype = 1 Then
+                FromTotal.Value = DT.Compute("min([TotalCode])", String.Empty).ToString
+                ToTotal.Value = DT.Compute("max([TotalCode])", String.Empty).ToString
+            ElseIf _pdtype = 2 Then
+                FromAsstant.Value = DT.Compute("min([TotalCode])", String.Empty).ToString
+                ToAsstant.Value = DT.Compute("max([TotalCode])", String.Empty).ToString
+            ElseIf _pdtype = 3 Then
+                FromDetail.Text = DT.Compute("min([TotalCode])", String.Empty).ToString
+                ToDetail.Text = DT.Compute("max([TotalCode])", String.Empty).ToString
+            ElseIf _pdtype = 4 Then
+                FromCost.Text = DT.Compute("min([TotalCode])", String.Empty).ToString
+                ToCost.Text = DT.Compute("max([TotalCode])", String.Empty).ToString
+            Else
+            End If
         End If
 
         If where_clause.Contains("[DocType] = '1'") = True Then ChkFirstDoc.Checked = True
@@ -87,6 +90,7 @@ Partial Friend Class frmAccObservViewNew
             Dim strList1 As String = DT.AsEnumerable().[Select](Function(row) row("SystemCode").ToString()).Distinct().[Aggregate](Function(s1, s2) s1 & "," & s2)
             SystemID.Properties.BeginUpdate()
             SystemID.EditValue = strList1
+            SystemID.Properties.EndUpdate()
             SystemID.RefreshEditValue()
         Else
 
