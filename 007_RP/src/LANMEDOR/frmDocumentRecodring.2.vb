@@ -324,7 +324,7 @@ Partial Friend Class frmDocumentRecodring
 
         DeleteProc = False
         JMPUB.Pub1.cond = " FinancYear = '" & Replace(FinancYear.Text, "'", "''") & "' And " & "TempDocNo = " & Val(TempDocNo.Text)
-        If JMPUB.SQLLib.ExecuteX(" Delete From A_AccDocItems Where " & JMPUB.Pub1.cond, False, 200, False, True, 0, OwnTrans) <= 0 Then
+        If JMPUB.SQLLib.ExecuteX(" Delete From A_AccDocItems Where " & JMPUB.Pub1.cond, False, 200, False, True, 0, OwnTrans) < 0 Then
         Else
             If JMPUB.SQLLib.ExecuteX(" Delete From A_AccDocuments Where " & JMPUB.Pub1.cond, False, 200, False, True, 0, OwnTrans) <= 0 Then Exit Function
 
