@@ -159,7 +159,7 @@ ErrTrap1:
                 If TempFlag Then
                     fgList.Rows = fgList.Rows + 1
                 End If
-                myTr.Rollback()
+                If myTr IsNot Nothing Then myTr.Rollback()
             End If
         Else
             'از اينجا
@@ -309,6 +309,12 @@ ErrTrap2:
             GetData(JMPUB.Pub1.enmFormState.sfsAddNew)
         Else
             If A_AccDocuments.Item(0).Item("UserCode").ToString <> JMPUB.Pub1.MyUserCode And Not UserAcR.IsReadAll Then ' اگر کاربر نسبت به سند دسترسی نخوانده باشد
+                Dim Text As String
+                Dim Style As MsgBoxStyle
+                Text = "اجازه مشاهده سند نداريد"
+                Style = MsgBoxStyle.OkOnly
+                JMPUB.Message.Msg(Text, Style)
+                Exit Sub
             End If
             GetData(JMPUB.Pub1.enmFormState.sfsView)
         End If
