@@ -61,6 +61,7 @@ Partial Class frmDocumentRecodring
         If R > 0 Then
 
             Beep()
+            DocStatus = CShort(cmbDocStatus.SelectedIndex)
             A_AccDocuments.Table.Reset()
         Else
             MsgBox(Err().Description)
@@ -176,7 +177,7 @@ Partial Class frmDocumentRecodring
                                 End If
                                 If Detail3Flag = False And .ColHidden(5) Then
                                     .ColHidden(5) = False
-                                Else
+                                ElseIf Detail3Flag = True Then
                                     .TextMatrix(eventArgs.Row, 5) = ""
                                 End If
                             Else
@@ -392,7 +393,7 @@ Partial Class frmDocumentRecodring
                     ' for the new row only further down, so this order matters.
                     FillDesc(EventArgs.NewRange.r1)
 
-                    If Detail2Flag = True Then
+                    If Detail2Flag = False Then
                         collock(4) = False
                         collock(3) = False
                         collock(5) = False
