@@ -68,7 +68,7 @@ Partial Friend Class frmDocumentRecodring
 	End Sub
 	
     Sub PaintC(ByRef flx_ As C1FlexGridClassic, ByRef Row_ As Integer, ByRef color_ As Color)
-		fgList.Cell(CellPropertySettings.flexcpBackColor, Row_, fgList.LeftCol, Row_, fgList.RightCol) = color_
+		flx_.Cell(CellPropertySettings.flexcpBackColor, Row_, flx_.LeftCol, Row_, flx_.RightCol) = color_
 	End Sub
 	
     ''' <summary>
@@ -107,7 +107,7 @@ Partial Friend Class frmDocumentRecodring
 		rsDetail = New DataView(SQLLib.SelectX(MySql, Nothing, "", True, 0, 200, False, False, 3600))
 		If rsDetail.Count = 0 Then  ' درصورت ختیار کردن تفصیل موهومی
 			MsgBox("اين تفصيل وجود ندارد")
-			flxList.TextMatrix(flxList.Row, DetailCol) = Nothing
+			flxList.TextMatrix(Row_, DetailCol) = Nothing
 			Exit Function
 		End If
 		
@@ -115,7 +115,7 @@ Partial Friend Class frmDocumentRecodring
 		' enough.
 		If Not rsDetail.Item(0).Item("AllowFlag") And DetailMode_ = mduParameter.enmDocumentDetails.enm_1_Detaile1 Then
             MsgBox("اين تفصيل به اين معين دسترسي ندارد")
-			flxList.TextMatrix(flxList.Row, DetailCol) = Nothing
+			flxList.TextMatrix(Row_, DetailCol) = Nothing
 		Else
 			
 			rsDetail.Dispose()
@@ -417,7 +417,7 @@ Partial Friend Class frmDocumentRecodring
                     Exit While
                 End If
 
-                While Cj <= CopyData(Ri).Count
+                While Cj <= CopyData(Ri).Count AndAlso Cj < fgList.Cols
                     ' Clipboard column 0 lands in grid column 1, matching CopyRows, which starts
                     ' reading at column 1.
                     fgList(fgList.Row + Ri, Cj) = CopyData(Ri).Item(Cj - 1)
@@ -444,7 +444,7 @@ Partial Friend Class frmDocumentRecodring
                             End If
                         End If
                     End If
-                    If fgList.TextMatrix(fgList.Row + Ri, 1) <> "" Then
+                    If fgList.TextMatrix(fgList.Row + Ri, 1) <> "" And (Cj >= 2 Or Cj = CopyData(Ri).Count) Then
                         rsAst = New DataView(SQLLib.UseX("A_AstDsc", " AstAccCode = " & SqlNumber(fgList.TextMatrix(fgList.Row + Ri, 1)), Nothing, "", 0, 200, False, 3600))
                         If rsAst.Count <> 0 Then
                             ' Accounts with AutoDocflag set are rejected the same way as denied
