@@ -51,9 +51,8 @@ Partial Friend Class frmDocumentRecodring
         On Error GoTo L0
         Dim I As Integer
         Dim FinancYear As String = ""
-        ' -1 marks "no TempDocNo found". A TempDocNo above 32767 overflows Int16 and exits through
-        ' the error handler.
-        Dim ShDocCode As Int16 = -1
+        ' -1 marks "no TempDocNo found". Held as Integer so TempDocNo values above 32767 fit.
+        Dim ShDocCode As Integer = -1
         For I = 0 To RS.FieldCount - 1
             Select Case RS.Item(I).Name
                 Case "FinancYear"
