@@ -7,6 +7,7 @@ Friend Class frmSearchDocument
 	Inherits DevExpress.XtraEditors.XtraForm
 	
 	Dim Cstate As Short
+	Dim OutcallDates As Boolean
 	
 	Public Sub SetState(ByRef n_state As Short)
 		
@@ -95,7 +96,7 @@ Friend Class frmSearchDocument
 	Private Sub adcArticleAnalyseSource_CurrentItemChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adcArticleAnalyseSource.CurrentItemChanged
 		' The DataSource check matters because clrForm sets DataSource to Nothing, which raises
 		' this event with no current row to read.
-		If adcArticleAnalyseSource.DataSource IsNot Nothing Then ArticleDesc.Text = CStr(adcArticleAnalyseSource.Current("ArticleDesc"))
+		If adcArticleAnalyseSource.DataSource IsNot Nothing AndAlso adcArticleAnalyseSource.Current IsNot Nothing Then ArticleDesc.Text = CStr(adcArticleAnalyseSource.Current("ArticleDesc"))
 	End Sub
 	
 	Private Sub frmSearchDocument_KeyDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
@@ -115,7 +116,7 @@ Friend Class frmSearchDocument
 		FinancYear.Text = JMPUB.Pub1.objYear.Financyear
 		SFinYear.Text = FinancYear.Text
 		EFinYear.Text = FinancYear.Text
-		SDocDate.Text = "/01/01"
+		If Not OutcallDates Then SDocDate.Text = "/01/01"
 		
 		
 		Dim ExtraWhere As String = ""
@@ -144,7 +145,7 @@ Friend Class frmSearchDocument
 
 		
 		' Keeps the last six characters, the month-day part in the form the "/00/00" mask expects.
-		EDocDate.Text = VB.Right(JMPUB.Pub1.curDate, 6)
+		If Not OutcallDates Then EDocDate.Text = VB.Right(JMPUB.Pub1.curDate, 6)
 		
 		
 	End Sub
@@ -160,7 +161,7 @@ Friend Class frmSearchDocument
             ' On an empty or invalid year, focus stays here; only a valid year moves on to the
             ' start date.
             If Len(Trim(FinancYear.Text)) = 0 Then
-                MsgBox("سال مالي را واردكنيد", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+                MsgBox("سال مالي را واردكنيد", MsgBoxStyle.OkOnly)
                 Exit Sub
             End If
 
@@ -356,6 +357,7 @@ Friend Class frmSearchDocument
         ToDetail.Text = TDet
 
         SetState(1)
+        OutcallDates = True
         Me.ShowDialog()
 
     End Sub
@@ -377,7 +379,7 @@ Friend Class frmSearchDocument
         End If
 
         If Len(Trim(FinancYear.Text)) = 0 Then
-            MsgBox("سال مالي را واردكنيد", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("سال مالي را واردكنيد", MsgBoxStyle.OkOnly)
             FinancYear.Focus()
             Exit Sub
         End If
@@ -398,21 +400,23 @@ Friend Class frmSearchDocument
         Dim StartDate, EndDate As Integer
         ' Joins the year with the "/00/00" month-day text, for example "yyyy" + "/mm/dd". DtoN
         ' returns a negative number for a date it rejects.
+        SFinYear.Text = FinancYear.Text
+        EFinYear.Text = FinancYear.Text
         StartDate = JMPUB.DateConvert.DtoN(SFinYear.Text & SDocDate.Text)
         EndDate = JMPUB.DateConvert.DtoN(EFinYear.Text & EDocDate.Text)
 
         If StartDate < 0 Then
-            MsgBox("تاريخ ابتداصحيح نيست", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("تاريخ ابتداصحيح نيست", MsgBoxStyle.OkOnly)
             SDocDate.Focus()
             Exit Sub
         End If
         If EndDate < 0 Then
-            MsgBox("تاريخ انتهاصحيح نيست", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("تاريخ انتهاصحيح نيست", MsgBoxStyle.OkOnly)
             EDocDate.Focus()
             Exit Sub
         End If
         If StartDate > EndDate Then
-            MsgBox("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", MsgBoxStyle.OkOnly)
             EDocDate.Focus()
             Exit Sub
         End If
@@ -459,13 +463,13 @@ Friend Class frmSearchDocument
 
         ' Val compares numerically, so "000010" and "10" are treated as equal.
         If Val(FromAsstant.Text) > Val(ToAsstant.Text) Then
-            MsgBox("شماره حساب معين ابتدابايدازشماره حساب معين انتها كوچكترباشد", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("شماره حساب معين ابتدابايدازشماره حساب معين انتها كوچكترباشد", MsgBoxStyle.OkOnly)
             FromAsstant.Focus()
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
             Exit Sub
         End If
         If Val(FromDetail.Text) > Val(ToDetail.Text) Then
-            MsgBox("شماره حساب تفصيل ابتدابايد ازشماره حساب تفصيل انتها كوچكترباشد", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("شماره حساب تفصيل ابتدابايد ازشماره حساب تفصيل انتها كوچكترباشد", MsgBoxStyle.OkOnly)
             FromDetail.Focus()
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
             Exit Sub
@@ -514,7 +518,7 @@ Friend Class frmSearchDocument
 
         adcArticleAnalyseSource.DataSource = JMPUB.SQLLib.SelectX(sql)
         If adcArticleAnalyseSource.Count = 0 Then
-            MsgBox("سندي با اين شرايط وجود ندارد", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.YesNo)
+            MsgBox("سندي با اين شرايط وجود ندارد", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
 
@@ -623,9 +627,8 @@ Friend Class frmSearchDocument
         Dim frm As frmMain
         frm = Windows.Forms.Application.OpenForms.Item("frmMain")
         frm.SetsbMain(JMPUB.Pub1.Buyer_Company)
-        ' This default of 99999 differs from the 9999999 the search uses. The box keeps whichever
-        ' default is set first.
-        If Len(Trim(ToAsstant.Text)) = 0 Then ToAsstant.Text = 99999
+        ' This default matches the 9999999 the search uses.
+        If Len(Trim(ToAsstant.Text)) = 0 Then ToAsstant.Text = 9999999
         If Not JMPUB.Tools.IsNormal(ToAsstant.Text) Then
             ToAsstant.Text = ""
             Exit Sub
