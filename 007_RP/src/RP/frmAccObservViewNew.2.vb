@@ -134,9 +134,9 @@ Partial Friend Class frmAccObservViewNew
         Dim TmpDvTr As DataView
         Dim StrSql As String
 
-        ' Load runs inside ShowDialog, after outcall_Conditions, so this replaces the DocType
-        ' value set there with -1.
-        Pub1.SendReportGenerator_DocType = -1
+        ' Load runs inside ShowDialog, after outcall_Conditions, so this keeps the DocType
+        ' value set there.
+        Pub1.SendReportGenerator_DocType = DocType
         'keep the History of Current Form State
         state = 1
         '-- check user acess
@@ -171,6 +171,8 @@ Partial Friend Class frmAccObservViewNew
         TmpDvTr.Sort = "Detailcode DESC"
         TmpTcost = CStr(TmpDvTr.Item(0)("Detailcode"))
         TmpDvTr.Dispose()
+        If VB.Len(VB.Trim(FromCost.Text)) = 0 Then FromCost.Text = TmpFcost
+        If VB.Len(VB.Trim(ToCost.Text)) = 0 Then ToCost.Text = TmpTcost
         ' Simulates Enter on EDocDate with the caller's clause, so the ledger loads with the
         ' defaults.
         Call EDocDate_KeyDown(EDocDate, New System.Windows.Forms.KeyEventArgs(System.Windows.Forms.Keys.Enter), _StrClause)
