@@ -19,6 +19,7 @@ Namespace RP
             Call DevTools.MoveHandleKey(KeyCode)
 
             If KeyCode = 13 Then
+                On Error GoTo ErrHandler
 
                 If Len(Trim(_SDocDate)) = 0 Then
                     Dim pContext As String = "تاريخ ابتداراواردكنيد"
@@ -331,6 +332,16 @@ Namespace RP
                 End If
 
             End If
+            Exit Sub
+ErrHandler:
+            Dim pErrContext As String = Err.Description
+            Dim pErrStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
+            LblLoadDataKol.Visible = False
+            LblLoadDataAst.Visible = False
+            LblLoadDataDet.Visible = False
+            LblLoadDataCost.Visible = False
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            JMPUB.Message.Msg(pErrContext, pErrStyle)
         End Sub
 
         Private Sub SDocDate_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs)
