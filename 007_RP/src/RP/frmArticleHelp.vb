@@ -22,6 +22,11 @@ Friend Class frmArticleHelp
     End Sub
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOk.Click
+        If dgArticle.Rows <= dgArticle.FixedRows Then
+            Rec_Pay.fvpArticleDesc = ""
+            Me.Close()
+            Exit Sub
+        End If
         Rec_Pay.fvpArticleDesc = dgArticle.TextMatrix(dgArticle.RowSel, dgArticle.ColSel)
         Me.Close()
     End Sub
