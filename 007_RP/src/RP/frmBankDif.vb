@@ -90,7 +90,7 @@ Friend Class frmBankDif
                     DtX = SQLLib.UseX("recpay", SqlWhere, Nothing, "", 0, 200, False, 3600)
 
                     If DtX.Rows.Count > 0 Then
-                        .set_TextMatrix(eventArgs.Row, clBankDif, CStr(DtX.Rows(0).Item("BankDif")))
+                        .set_TextMatrix(eventArgs.Row, clBankDif, DtX.Rows(0).Item("BankDif").ToString())
                     Else
                         Message.Msg("ركورد مروبوطه در جدول دريافت پرداختها پيدا نمي شود", MsgBoxStyle.OkOnly)
                     End If
