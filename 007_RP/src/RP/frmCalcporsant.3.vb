@@ -45,6 +45,7 @@ Partial Friend Class frmCalcporsant
         Me.Cursor = Cursors.WaitCursor
         MGrid.Enabled = False
         GroupBox1.Enabled = False
+        Try
         ' Clearing the lookups first means a query that returns no rows leaves them empty rather
         ' than showing the previous branch's figures.
         GridBuy.DataSource = Nothing
@@ -60,12 +61,12 @@ Partial Friend Class frmCalcporsant
 
         ' The month is SelectedIndex, one less than the selected month, so this loads last month's
         ' sheet. For the first month it asks for month 0.
-        Dim Strsql As String = "SELECT P.FinancYear, P.Month, P.InvCode, P.Row, P.[Desc], P.PriceSale_S, P.PriceSale_B, P.Margin, P.MarginPer, P.Cheqs, P.PCodes, P.Costs, P.Facts,P.Docs,P.TempDocNo,P.idAutoDoc FROM A_BranchPoorsant P WHERE P.FinancYear='{0}' and P.Month = {1} AND P.InvCode ={2}"
+        Dim Strsql As String = "SELECT P.FinancYear, P.Month, P.InvCode, P.Row, P.[Desc], P.PriceSale_S, P.PriceSale_B, P.Margin, P.MarginPer, P.Cheqs, P.PCodes, P.Costs, P.Facts,P.Docs,P.TempDocNo,P.idAutoDoc FROM A_BranchPoorsant P WHERE P.FinancYear='{0}' and P.Month = {1} AND P.InvCode IN ({2})"
         Strsql = String.Format(Strsql, SafeYear, FMonth.SelectedIndex.ToString, InvCodes)
 
         TblPrevMonth = SQLLib.SelectX(Strsql, Nothing, "", True, 0, 200, False, False, 3600)
 
-        Strsql = "SELECT P.FinancYear, P.Month, P.InvCode, P.Row, P.[Desc], P.PriceSale_S, P.PriceSale_B, P.Margin, P.MarginPer, P.Cheqs, P.PCodes, P.Costs, P.Facts,P.Docs,P.TempDocNo,P.idAutoDoc FROM A_BranchPoorsant P WHERE P.FinancYear='{0}' and P.Month = {1} AND P.InvCode ={2}"
+        Strsql = "SELECT P.FinancYear, P.Month, P.InvCode, P.Row, P.[Desc], P.PriceSale_S, P.PriceSale_B, P.Margin, P.MarginPer, P.Cheqs, P.PCodes, P.Costs, P.Facts,P.Docs,P.TempDocNo,P.idAutoDoc FROM A_BranchPoorsant P WHERE P.FinancYear='{0}' and P.Month = {1} AND P.InvCode IN ({2})"
         ' This month's saved sheet, if any, decides between restoring it and building a new one.
         Strsql = String.Format(Strsql, SafeYear, FMonth.SelectedIndex + CDbl(1.ToString), InvCodes)
         TblPSante = SQLLib.SelectX(Strsql, Nothing, "", True, 0, 200, False, False, 3600)
@@ -166,7 +167,7 @@ Partial Friend Class frmCalcporsant
 
         ' Payroll net pay for the month is combined with branch documents on TotalAccCode 30 and
         ' SystemCode 8. The document part uses the absolute balance, so its sign is lost.
-        SqlStr = "Select cast(0  as bit) as Chk,T.* FROM (SELECT F.Pcode, P.Fname + ' ' + P.Lname AS PName,PJ.JobDesc, sum(F.NetPay) AS NetPay FROM P_Fish F inner JOIN P_Personel P ON F.Pcode = P.Pcode Left outer join  P_vwJobs pj ON F.idJobCode=pj.idJob INNER join Inventory I ON F.CostCode=I.DetailCode  WHERE F.Yeeaar='{0}' and F.Moonth={1} and I.InvCode = {2}    GROUP BY F.Pcode, P.Fname,P.Lname,pj.JobDesc UNION ALL SELECT  AI.AstAccCode,AST.AstAccDesc,'سند شعبه',abs(sum(AI.DebtPrice-AI.CredPrice)) AS NetPay FROM A_AccDocuments A INNER join A_AccDocItems AI ON A.FinancYear = AI.FinancYear AND A.TempDocNo = AI.TempDocNo inner join A_AstAccIdent AST ON AI.AstAccCode = AST.AstAccCode Inner Join InVentory I on I.DetailCode = AI.DetailAccCode WHERE AI.TotalAccCode in (30) AND  I.InvCode In ({2}) AND A.DocDate BETWEEN {3} AND  {4}   and A.FinancYear='{0}' AND A.SystemCode=8 GROUP BY A.FinancYear,AI.AstAccCode,AST.AstAccDesc ) as T "
+        SqlStr = "Select cast(0  as bit) as Chk,T.* FROM (SELECT F.Pcode, P.Fname + ' ' + P.Lname AS PName,PJ.JobDesc, sum(F.NetPay) AS NetPay FROM P_Fish F inner JOIN P_Personel P ON F.Pcode = P.Pcode Left outer join  P_vwJobs pj ON F.idJobCode=pj.idJob INNER join Inventory I ON F.CostCode=I.DetailCode  WHERE F.Yeeaar='{0}' and F.Moonth={1} and I.InvCode IN ({2})    GROUP BY F.Pcode, P.Fname,P.Lname,pj.JobDesc UNION ALL SELECT  AI.AstAccCode,AST.AstAccDesc,'سند شعبه',abs(sum(AI.DebtPrice-AI.CredPrice)) AS NetPay FROM A_AccDocuments A INNER join A_AccDocItems AI ON A.FinancYear = AI.FinancYear AND A.TempDocNo = AI.TempDocNo inner join A_AstAccIdent AST ON AI.AstAccCode = AST.AstAccCode Inner Join InVentory I on I.DetailCode = AI.DetailAccCode WHERE AI.TotalAccCode in (30) AND  I.InvCode In ({2}) AND A.DocDate BETWEEN {3} AND  {4}   and A.FinancYear='{0}' AND A.SystemCode=8 GROUP BY A.FinancYear,AI.AstAccCode,AST.AstAccDesc ) as T "
         SqlStr = String.Format(SqlStr, SafeYear, FMonth.SelectedIndex + CDbl(1.ToString), InvCodes, DtoN(TxtFdate.Text), DtoN(TxtTdate.Text))
 
         SalaryTable = SQLLib.SelectX(SqlStr, Nothing, "", True, 0, 200, False, False, 3600)
@@ -213,9 +214,11 @@ Partial Friend Class frmCalcporsant
         CmbDetailCode.DataSource = SalaryTable
 
 
+        Finally
         MGrid.Enabled = True
         GroupBox1.Enabled = True
         Me.Cursor = Cursors.Default
+        End Try
 
     End Sub
 
