@@ -373,8 +373,8 @@ Partial Class frmCalcporsant
             TableNewRow.AcceptChanges()
         Else
 
-            ' When PTable has no rows the loop never runs, and the returned table has no columns
-            ' at all, unlike the blank statement.
+            ' When PTable has no rows the loop never runs, and the returned table takes the blank
+            ' statement's columns with no rows.
             For Each newRowProfit As DataRow In PTable.Rows
                 ' The schema is built only on the first row and must match the blank statement's
                 ' columns exactly.
@@ -433,6 +433,9 @@ Partial Class frmCalcporsant
                 ' statement.
                 TableNewRow.AcceptChanges()
             Next
+            If TableNewRow.Columns.Count = 0 Then
+                TableNewRow = NewData(Nothing).Clone()
+            End If
         End If
         Return TableNewRow
     End Function
