@@ -26,7 +26,7 @@ Partial Class frmCalcporsant
             e.RepositoryItem = GridSale
         ElseIf e.RowHandle = 2 AndAlso e.Column.FieldName Is "PriceSale_B" Then
             e.RepositoryItem = GridBuy
-        ElseIf e.RowHandle = 13 AndAlso e.Column.FieldName Is "PriceSale_S" Then
+        ElseIf e.RowHandle = 13 AndAlso e.Column.FieldName Is "PriceSale_S" AndAlso (TblVerify Is Nothing OrElse TblVerify.Rows.Count = 0) Then
             e.RepositoryItem = GridVerify
         ElseIf e.RowHandle = 4 AndAlso e.Column.FieldName Is "PriceSale_S" Then
             ' When the table is Nothing or has no rows, no pop-up is assigned and the cell keeps
