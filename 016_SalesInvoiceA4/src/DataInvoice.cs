@@ -258,7 +258,7 @@ namespace SalesInvoiceA4
             companyName,
             "\n",
             (Convert.IsDBNull(dr["FactNo"]) ? null : (int?) dr["FactNo"]).ToString(),
-            (Convert.IsDBNull(dr["strFactDate"]) ? null : (string) dr["strFactDate"]).Trim(),
+            (Convert.IsDBNull(dr["strFactDate"]) ? null : (string) dr["strFactDate"])?.Trim(),
             (Convert.IsDBNull(dr["DetailCode1"]) ? null : (int?) dr["DetailCode1"]).ToString())),
           InvoiceType = invoiceType,
           CityCode = Convert.IsDBNull(dr["CityCode"]) ? null : (string) dr["CityCode"],
