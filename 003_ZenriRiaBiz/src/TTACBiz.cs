@@ -553,10 +553,10 @@ namespace ZenriRia.Biz
             }
             catch (Exception ex)
             {
-                // An exception is stored as 255, and the caller gets an empty response rather than
-                // the exception.
+                // An exception is stored as 255, and the caller gets a response with the same code
+                // and text rather than the exception.
                 new TTACBiz().NewPostSubmit(header.FinancYear, header.TypeNo, header.idRD, string.Format("{0}::{1}", ex.Message, ex.InnerException), 255);
-                return new CaptureResponse();
+                return new CaptureResponse() { StatusCode = 255, Message = string.Format("{0}::{1}", ex.Message, ex.InnerException) };
             }
             
         }
