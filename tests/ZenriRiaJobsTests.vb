@@ -279,7 +279,8 @@ Public Class ZenriRiaJobsTests
             End Sub)
     End Sub
 
-    ' 001 ساخت دیسک کلر (دريافت و پرداخت): a date picked for its "to" box is spelt out in words on the box (001's number-to-words).
+    ' 001 ساخت دیسک کلر (دريافت و پرداخت): a date picked for its "to" box is spelt out in words on the box (001's number-to-words); its year
+    ' stepped down (Down key) from 1399/12/30 gives the last day of 1398's Esfand.
     <Fact>
     Public Sub ClearingDiskDateIsSpeltInWords()
         MainTests.FromRibbon("دريافت و پرداخت", "ساخت دیسک کلر",
@@ -293,6 +294,10 @@ Public Class ZenriRiaJobsTests
                 Next
                 Assert.Equal({"1405/09/24 سه شنبه : بیست و چهارم آذر ماه یک هزار و چهارصد و پنج", "1403/01/13 دوشنبه : سیزدهم فروردین ماه یک هزار و چهارصد و سه",
                               "1399/12/30 شنبه : سیم اسفند ماه یک هزار و سیصد و نود و نه"}, Said)
+                Dim Y = CType(Members.Field(C, "txtYear"), TextBox)
+                Members.Invoke(Y, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                Members.Invoke(Y, "OnKeyDown", New KeyEventArgs(Keys.Down))
+                Assert.Equal("1398/12/29", C.TextDate)
             End Sub)
     End Sub
 
