@@ -979,7 +979,8 @@ Public Class SalaryJobsTests
         End Try
     End Sub
 
-    ' Constants (Personel): the night coefficient and the year's bonus cap typed are saved, the cap with the rest.
+    ' Constants (Personel): the night coefficient and the year's bonus cap typed are saved, the cap with the rest, and still shown when the screen is
+    ' activated again.
     <Fact>
     Public Sub PersonelConstantsAreSaved()
         Try
@@ -987,6 +988,8 @@ Public Class SalaryJobsTests
                                                   Box(F, "CoeNight").Text = "0.4"
                                                   Box(F, "MaxYearGift").Text = "50000000"
                                                   Click(F, "m_save")
+                                                  Members.Invoke(F, "OnActivated", EventArgs.Empty)
+                                                  Assert.Equal("0.4 50000000", Box(F, "CoeNight").Text & " " & Box(F, "MaxYearGift").Text)
                                               End Sub)
             Assert.Equal({"1405 0.4 50000000"}, Lines("Select CYear, CoeNight, MaxYearGift From P_Constant"))
         Finally
