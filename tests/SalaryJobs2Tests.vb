@@ -214,7 +214,8 @@ Public Class SalaryJobs2Tests
         End Try
     End Sub
     ' Shift management: the plan of the chosen branch's staff is loaded for the days typed (their usual shift), one day's shift is changed in
-    ' the grid as the shift list's pick does, and saving stores every listed day; loaded again the changed day keeps its shift.
+    ' the grid as the shift list's pick does, and saving stores every listed day, those of a person without a usual shift (9952) with no shift name or bounds;
+    ' loaded again the changed day keeps its shift.
     <Fact>
     Public Sub ShiftPlanIsLoadedEditedAndSaved()
         TwoEmployees()
@@ -223,7 +224,7 @@ Public Class SalaryJobs2Tests
         Based("شيفت", "9952", "عصر", "15", "23")
         OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F) NewUnit(F, CType(Box(F, "TreeView1"), TreeView).Nodes(0), "9951", "توليد", New List(Of String)))
         Filed(Sub(F, P) CType(Box(F, "ShiftTemp"), ComboBox).SelectedValue = 9951, 9951)
-        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CostCode = (Select DetailCode From Inventory Where InvCode = 1), DepId = (Select DepId From P_Chart Where DepCode = 9951) Where Pcode = 9951")
+        SQLLib.ExecuteX("Update P_SalaryOrderLast Set CostCode = (Select DetailCode From Inventory Where InvCode = 1), DepId = (Select DepId From P_Chart Where DepCode = 9951) Where Pcode In (9951, 9952)")
         Try
             Dim Shown As String() = Nothing
             Dim Texts = OnScreen("پرسنلي", "مدیریت شیفت پرسنل", Sub(F)
@@ -242,6 +243,7 @@ Public Class SalaryJobs2Tests
             Assert.Contains(".ثبت انجام شد", Texts)
             Assert.Equal({"1405/02/01 9951 صبح", "1405/02/02 9952 عصر", "1405/02/03 9951 صبح"}, Lines("Select ActionDateStr, ShiftTemp, ShiftDesc From P_ActionShifts Where PCode = 9951 Order By ActionDate"))
             Assert.Equal({"1405/02/01 صبح", "1405/02/02 عصر", "1405/02/03 صبح"}, Shown)
+            Assert.Equal({"3"}, Lines("Select Count(*) From P_ActionShifts Where PCode = 9952 And ShiftDesc Is Null And MinVal Is Null And MaxVal Is Null"))
         Finally
             SQLLib.ExecuteX("Delete From P_ActionShifts Where PCode In (9951, 9952) Update P_Personel Set ShiftTemp = Null Where Pcode = 9951")
         End Try
