@@ -271,7 +271,7 @@ Public Class SalaryJobs2Tests
             SQLLib.ExecuteX("Update P_Personel Set rtbDate = Null, rtbOverMonth = Null Where Pcode In (9951, 9952)")
         End Try
     End Sub
-    ' Automatic orders: a draft order for every active person with an order in force, its base pay by the expression typed (s1 + 1000000);
+    ' Automatic orders: a draft order for every active person with an order in force, its base pay and group by the expressions typed (s1 + 1000000, gp + 1);
     ' run again while the drafts stand, it refuses and lists the staff who have one.
     <Fact>
     Public Sub AutomaticOrdersMakeDraftsOnceOnly()
@@ -286,6 +286,7 @@ Public Class SalaryJobs2Tests
                           Box(F, "ActDate").Text = "1405/10/01"
                           Box(F, "CalcDate").Text = "1405/10"
                           Box(F, "_salExp_1").Text = "s1 + 1000000"
+                          Box(F, "txtGroup").Text = "gp + 1"
                           Said.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "save"), Sub(D)
                                                                                                Listed.Add(D.GetType.Name)
                                                                                                D.Close()
@@ -293,7 +294,7 @@ Public Class SalaryJobs2Tests
                       End Sub
             Said.AddRange(OnScreen("پرسنلي", "توليد خودكار احكام", Act))
             Assert.Contains(Said, Function(T) T.Contains("ثبت پيش نويس انجام شد"))
-            Assert.Equal({"9951 81000000 20000000 1405 10", "9952 61000000 0 1405 10"}, Lines("Select Pcode, Sal1, Sal2, CalcYear, CalcMonth From P_PreSalaryOrder Where Pcode In (9951, 9952) Order By Pcode"))
+            Assert.Equal({"9951 81000000 20000000 1405 10 1", "9952 61000000 0 1405 10 1"}, Lines("Select P.Pcode, Sal1, Sal2, CalcYear, CalcMonth, P.[Group] - V.gp From P_PreSalaryOrder P Join p_vwAutoSalaryOrder_V1 V On V.pCode = P.Pcode Where P.Pcode In (9951, 9952) Order By P.Pcode"))
             OnScreen("پرسنلي", "توليد خودكار احكام", Act)
             Assert.Equal({"frmOrderTest"}, Listed.ToArray)
             Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From P_PreSalaryOrder Where Pcode In (9951, 9952)")))
