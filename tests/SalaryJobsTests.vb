@@ -494,21 +494,24 @@ Public Class SalaryJobsTests
     End Sub
 
     ' The attendance file: its field widths (Config "فرمت فایلTEXT") and expressions (Config "عبارات ورود كاركرد از فايل") set as the user types them,
-    ' then a file with two employees' lines is read and moved into their work days of the month typed.
+    ' then a file with two employees' lines is read and moved into their work days of the month typed; with three header lines set, the file is
+    ' too short and its load is refused.
     <Fact>
     Public Sub AttendanceFileIsReadIntoTheWorkDays()
         TwoEmployees()
         Dim File = IO.Path.Combine(IO.Path.GetTempPath(), "action" & Process.GetCurrentProcess.Id & ".txt")
         IO.File.WriteAllLines(File, {"09951227010000", "09952227000016"})
         Try
-            OnScreen("پيكربندي", "فرمت فایلTEXT", Sub(F)
+            Dim Layout = Sub(Header As String) OnScreen("پيكربندي", "فرمت فایلTEXT", Sub(F)
                                                      For Each B In {"IsYMinText", "HourORMinute", "Header", "RecordLen", "f5L", "f6L", "f7L", "f8L", "f9L", "f10L", "f11L", "f12L", "f13L", "f14L", "f15L", "f16L", "f17L", "f18L", "f19L", "f20L"}
                                                          Box(F, B).Text = "0"
                                                      Next
                                                      Box(F, "HourORMinute").Text = "1"
+                                                     Box(F, "Header").Text = Header
                                                      Box(F, "f1L").Text = "5" : Box(F, "f2L").Text = "3" : Box(F, "f3L").Text = "3" : Box(F, "f4L").Text = "3"
                                                      Click(F, "cmdUpdate")
                                                  End Sub)
+            Layout("0")
             OnScreen("پيكربندي", "عبارات ورود كاركرد از فايل", Sub(F)
                                                                   For Each B In {"Yeeaar", "Moonth", "Night", "DefWork", "VacWiths", "VacNons", "Friday", "Disease", "Trafic", "Lunch", "DefLunch", "Mision", "PrePay", "Shift", "Seek", "IsCalc", "OverHoliday", "ShiftTime"}
                                                                       Box(F, B).Text = "0"
@@ -530,6 +533,16 @@ Public Class SalaryJobsTests
                                                                        End Sub, True)
             Assert.Equal("اطلاعات كاركرد براي  2  نفر منتقل شد", Info)
             Assert.Equal({"9951 227.33 10 0", "9952 211.33 0 16"}, Lines("Select Pcode, Round([Work], 2), [Over], absence From P_Action Where Yeeaar = 1405 And Moonth = 1 And Pcode In (9951, 9952) Order By Pcode"))
+            Layout("3")
+            OnScreen("پرسنلي", "خواندن اطلاعات كاركرد از پرونده -جديد", Sub(F)
+                                                                           Dim Dlg = Box(F, "ExpDlg")
+                                                                           Dialogs.Answering(Of Form)(Sub() Click(F, "CmdRet"), Sub(D)
+                                                                                                                                  CType(Own(Dlg, "fileNameComboBox"), Control).Text = File
+                                                                                                                                  CType(Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                                                                              End Sub)
+                                                                           Info = Box(F, "InfLabel").Text
+                                                                       End Sub, True)
+            Assert.Equal("خطا !!!بارگذاری فایل اطلاعات انجام نشد", Info)
         Finally
             IO.File.Delete(File)
             SQLLib.ExecuteX("Delete From P_Action Where Pcode In (9951, 9952)")
