@@ -700,7 +700,7 @@ namespace ZenriRia.DistributionSystem.Commercial
                                 // Every good picked in the selector overwrites the same prize
                                 // row, so with several picks only the last one stays; the row is
                                 // looked up once, before its GoodCode changes.
-                                DataRow dr = PrizeSource.Select("PrizeDetailID =" + gridPrize.CurrentRow.Cells["PrizeDetailID"].Value.ToString() + " And GoodCode ='" + gridPrize.CurrentRow.Cells["GoodCode"].Value + "'")[0];
+                                DataRow dr = PrizeSource.Select(PrizeRowFilter(gridPrize.CurrentRow))[0];
                                 for (int i = 0; i < frm.DT.Rows.Count; i++)
                                 {
 
@@ -881,8 +881,8 @@ WHERE        (p.CatCode = 11) AND ( ConditionID = " + ConditionID + ") ";
                 return;
 
             // Double-clicking a basket row copies its good into the prize row selected in
-            // gridPrize, matched by PrizeDetailID and GoodCode.
-            DataRow dr = PrizeSource.Select("PrizeDetailID =" + gridPrize.CurrentRow.Cells["PrizeDetailID"].Value.ToString() + " And GoodCode ='" + gridPrize.CurrentRow.Cells["GoodCode"].Value + "'")[0];
+            // gridPrize, matched by PrizeDetailID, GoodCode and LevelID.
+            DataRow dr = PrizeSource.Select(PrizeRowFilter(gridPrize.CurrentRow))[0];
 
             if (dr != null)
             {
@@ -1204,8 +1204,8 @@ WHERE        (p.CatCode = 11) AND ( ConditionID = " + ConditionID + ") ";
 
                         //جایزه
                         DataRow tmpPrize = PrizeSource.NewRow();
-                        // PrizeID and PrizeDetailID stay null for template prizes; lookups that
-                        // filter on PrizeDetailID find no match for these rows.
+                        // PrizeID and PrizeDetailID stay null for template prizes; the prize
+                        // lookups match them with PrizeDetailID IS NULL (PrizeRowFilter).
                         tmpPrize["PrizeID"] = DBNull.Value;
                         tmpPrize["PrizeDetailID"] = DBNull.Value;
                         tmpPrize["ConditionID"] = ConditionID;
