@@ -291,8 +291,8 @@ namespace ZenriRia.DistributionSystem
 
         private void txtName_KeyPress(object sender, KeyPressEventArgs e)
         {
-            // Only digits 0 to 9 are accepted from the keyboard.
-            if (e.KeyChar < '0' || e.KeyChar > '9')
+            // Only digits 0 to 9 and Backspace are accepted from the keyboard.
+            if ((e.KeyChar < '0' || e.KeyChar > '9') && e.KeyChar != '\b')
                 e.Handled = true;
         }
 
