@@ -108,11 +108,18 @@ WHERE        (t.ClassType = 2) and i.DetailClass in (select classcode FROM      
         private void radMenuItem3_Click(object sender, EventArgs e)
         {
             this.Cursor = System.Windows.Forms.Cursors.WaitCursor;
-            // The row is taken before the reload so it can be reselected, and the entry form then
-            // reads the reloaded values.
-            GridEXRow myRow = gridBatch.CurrentRow;
+            // The row's key is taken before the reload so its row can be reselected, and the
+            // entry form then reads the reloaded values.
+            object key = gridBatch.GetValue("DetailAccCode");
             LoadData();
-            gridBatch.MoveTo(myRow);
+            foreach (GridEXRow myRow in gridBatch.GetRows())
+            {
+                if (object.Equals(myRow.Cells["DetailAccCode"].Value, key))
+                {
+                    gridBatch.MoveTo(myRow);
+                    break;
+                }
+            }
             if (gridBatch.GetValue("DetailAccCode") == null)
             {
                 this.Cursor = System.Windows.Forms.Cursors.Default;
