@@ -113,7 +113,7 @@ namespace ZenriRia.DistributionSystem.Reports.Sales
 ",(Amount+RetAmount) SumAmount,(Price+RetPrice)SumPrice,\r\n" +
 "isnull(CountFact*100/nullif(@SalesCount,0),0) SCountPer,isnull(CountFactRet*100/nullif(@RetCount,0),0) RetCountPer,\r\n" +
 "isnull(round(Price*100/nullif(@Sales,0),2),0) SalePer,isnull(round(RetPrice*100/nullif(@Ret,0),2),0) RetPer\r\n" +
-",round((Price+RetPrice)*100/@Sum,2) SumPer\r\n" +
+",isnull(round((Price+RetPrice)*100/nullif(@Sum,0),2),0) SumPer\r\n" +
 ",isnull(vv.rowPrice,0)VPrice,isnull(round(vv.rowPrice*100/@SumV,2),0) VPricePer\r\n" +
 ",isnull(round((isnull(vv.rowPrice,0)*100)/nullif((Price+RetPrice),0),2),0) Z\r\n" +
 " from \r\n" +
