@@ -136,7 +136,8 @@ Public Class ZenriRiaJobs2Tests
         Assert.Equal({"Z9402 1"}, Kept)
     End Sub
 
-    ' A quota (سهمیه بندی کالا, new): saved without goods it is refused; 5 of Z9401 per invoice line at centre 1 is saved active with its good and centre.
+    ' A quota (سهمیه بندی کالا, new): saved without goods it is refused; its goods are not picked before its kind; with its centre taken off the list again
+    ' it is refused for no one; 5 of Z9401 per invoice line at centre 1 (picked again) is saved active with its good and centre.
     <Fact>
     Public Sub QuotaIsSavedWithItsGoodAndCentre()
         J.Parties()
@@ -152,8 +153,14 @@ Public Class ZenriRiaJobs2Tests
                         CType(Members.Field(D, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
                         CType(Members.Field(D, "cmbPGroup"), ComboBox).SelectedValue = 3
                         J.Pick(CType(Members.Field(D, "uiButton5"), Button), "1")
+                        Assert.Equal({"نوع اعمال را انتخاب کنید"}, Dialogs.Answering(Of ZenriRia.UC.FrmShowDataSelector)(Sub() J.Click(D, "radButton2"), Sub(S) S.Close()))
                         CType(Members.Field(D, "cmbType"), ComboBox).SelectedIndex = 0
                         J.Pick(CType(Members.Field(D, "radButton2"), Button), "Z9401")
+                        Dim P = CType(Members.Field(D, "gridPermision"), Janus.Windows.GridEX.GridEX)
+                        P.Row = 0
+                        Members.Invoke(P, "OnCellContentClick", New DataGridViewCellEventArgs(P.Columns("Deleted").Index, 0))
+                        Assert.Equal({"آیا برای ثبت نهایی مطمئن هستید؟", "مشمولین سهمیه انتخاب نشده اند"}, Yes(Sub() J.Click(D, "btnOk")))
+                        J.Pick(CType(Members.Field(D, "uiButton5"), Button), "1")
                         Assert.Equal({"آیا برای ثبت نهایی مطمئن هستید؟"}, Yes(Sub() J.Click(D, "btnOk")))
                     End Sub)
             End Sub)
