@@ -159,7 +159,7 @@ Public Class ZenriRiaJobsTests
         Assert.False(E.Visible)
     End Sub
 
-    ' تعریف مشتریان, new: customer 9403 of class 94 with his phone, listed once saved.
+    ' تعریف مشتریان, new: customer 9403 of class 94 with his phone, listed once saved; then edited there and on اعتبارات مشتریان.
     <Fact>
     Public Sub NewCustomerIsSavedAndListed()
         Parties()
@@ -172,6 +172,20 @@ Public Class ZenriRiaJobsTests
                 Assert.Contains("9403 مشتري تازه 021-5550", Enumerable.Range(0, G.RowCount).Select(Function(I) String.Format("{0} {1} {2}", G.GetRow(I).Cells("DetailAccCode").Value, G.GetRow(I).Cells("DetailAccDesc").Value, G.GetRow(I).Cells("Tel").Value)))
             End Sub)
         Assert.Equal({"9403 94 021-5550"}, Rows("Select a.DetailAccCode, a.DetailClass, c.Tel From A_DetailAccIdent a Join CompanyPersonIdent c On c.CompanyCode = a.DetailAccCode Where a.DetailAccCode = 9403"))
+        ' Here and on اعتبارات مشتریان, 9403 listed by his code, the code box cleared, his row edited: the list reloads with every customer (9401 first),
+        ' and his phone and credit are saved, not 9401's.
+        For Each S In {"تعریف مشتریان", "اعتبارات مشتریان"}
+            MainTests.FromRibbon("پخش", S,
+                Sub(H)
+                    Dim U = CType(Members.Field(H, "ucCustomer"), UCSelector)
+                    U.ID = "9403"
+                    Dialogs.Answering(Sub() Click(H, "radMenuItem1"))
+                    U.ID = "-1"
+                    Click(H, "radMenuItem3")
+                    If S = "تعریف مشتریان" Then EnterCustomer("", "", "Tel", "021-5551") Else EnterCustomer("", "", "Dsc3", "6000")
+                End Sub)
+        Next
+        Assert.Equal({"9401 021 ", "9403 021-5551 6000"}, Rows("Select CompanyCode, Tel, Dsc3 From CompanyPersonIdent Where CompanyCode In (9401, 9403) Order By CompanyCode"))
     End Sub
 
     ' اعتبارات مشتریان: 9401's credit set to 5000 on his row; his approved order of 7000 is then listed over credit, with the reason, where credit is checked.
@@ -263,7 +277,7 @@ Public Class ZenriRiaJobsTests
         Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401 Union All Select 1 From GoodRecDlvH Where FactType = 13 And DetailCode = 9401"))
     End Sub
 
-    ' گزارش عملکرد ویزیتورها over the working day: visitor 9402's row holds his invoice of 5 goods for 7000 and no return.
+    ' گزارش عملکرد ویزیتورها over the working day: visitor 9402's row holds his invoice of 5 goods for 7000 and no return (nor return invoice).
     <Fact>
     Public Sub VisitorReportSumsTheInvoiceOfTheVisitor()
         Parties()
@@ -274,8 +288,8 @@ Public Class ZenriRiaJobsTests
                 CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
                 Assert.Empty(Dialogs.Answering(Sub() Click(R, "btnOk")))
                 Dim G = CType(Members.Field(R, "gridVisitor"), Janus.Windows.GridEX.GridEX)
-                Assert.Equal({"1 5 7000 0"}, Enumerable.Range(0, G.RowCount).Where(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode2").Value) = "9402").
-                             Select(Function(I) String.Join(" ", {"CountFact", "SumAmount", "SumPrice", "RetPrice"}.Select(Function(C) CDbl(G.GetRow(I).Cells(C).Value)))))
+                Assert.Equal({"1 0 5 7000 0"}, Enumerable.Range(0, G.RowCount).Where(Function(I) Convert.ToString(G.GetRow(I).Cells("DetailCode2").Value) = "9402").
+                             Select(Function(I) String.Join(" ", {"CountFact", "CountFactRet", "SumAmount", "SumPrice", "RetPrice"}.Select(Function(C) CDbl(G.GetRow(I).Cells(C).Value)))))
             End Sub)
     End Sub
 
