@@ -191,12 +191,23 @@ Public Class ZenriRiaJobs3Tests
             Sub(R) Assert.Equal({"1 7000 18400"}, Lines(Grid(R, "gridBasket"), "InvCode", "SumPrice", "StockBuyPrice")))
     End Sub
 
-    ' کاردکس تعدادی و ریالی: Z9401 delivered on its sale (1803), 3 for 3000.
+    ' کاردکس تعدادی و ریالی: Z9401 delivered on its sale (1803), 3 for 3000; its row double-clicked shows that delivery at centre 1.
     <Fact>
     Public Sub KardexShowsTheSaleDelivery()
         SuppliedAndInvoiced()
+        Dim ByCentre As String() = Nothing
         Report(Of ZenriRia.DistributionSystem.Reports.Stock.FrmStockTransaction)("کاردکس تعدادی و ریالی", Sub(R) Return,
-            Sub(R) Assert.Contains("Z9401 -3 -3000", Lines(Grid(R, "gridBasket"), "GoodCode", "Stock1803", "Price1803")))
+            Sub(R)
+                Dim G = Grid(R, "gridBasket")
+                Assert.Contains("Z9401 -3 -3000", Lines(G, "GoodCode", "Stock1803", "Price1803"))
+                G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                Dialogs.Answering(Of ZenriRia.DistributionSystem.Reports.Stock.FrmStockTransactionOverInvCode)(Sub() Members.Invoke(G, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, G.Row)),
+                    Sub(D)
+                        ByCentre = Lines(Grid(D, "gridBasket"), "InvCode", "Stock1803")
+                        D.Close()
+                    End Sub)
+            End Sub)
+        Assert.Equal({"1 -3"}, ByCentre)
     End Sub
 
     ' گزارش موجودی - جوایز - فروش, all goods: each good's supplier, its sales over the day and its stock.
@@ -249,10 +260,17 @@ Public Class ZenriRiaJobs3Tests
             Sub(R) Assert.Equal({"9431 3000 3000 7"}, Lines(Grid(R, "gridProd"), "DetailAccCode", "SalesPriceA", "SumSalesPrice", "StockA")))
     End Sub
 
-    ' آنالیز فروش و وصول روزانه, centre 1 ticked: the day's invoice (7000), 1 x Z9401 returned on it (مدیریت فاکتورهای برگشتی) and the cheque received on it (3000).
+    ' آنالیز فروش و وصول روزانه, centre 1 ticked: the day's invoice (7000) and the cheque received on it (3000), with no return (one invoice, no return
+    ' invoice); then 1 x Z9401 returned on it (مدیریت فاکتورهای برگشتی).
     <Fact>
     Public Sub DailySalesReportSetsTheDaysSalesReturnsAndReceipts()
         InvoicedAndPartPaid()
+        Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptSaleDaily)("آنالیز فروش و وصول روزانه",
+            Sub(R)
+                Dim C = CType(Members.Field(R, "cmbInv"), Telerik.WinControls.UI.RadCheckedDropDownList)
+                C.SetItemChecked(Enumerable.Range(0, C.Items.Count).Single(Function(I) CInt(CType(C.Items(I), DataRowView)("InvCode")) = 1), True)
+            End Sub,
+            Sub(R) Assert.Equal({Pub1.curDate & " 1 0 7000  3000"}, Lines(Grid(R, "gridInv"), "StrDate", "CountFact", "CountFactRet", "Price", "RetPer", "VPrice")))
         J.Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
             Sub(H)
                 Dialogs.Answering(Of FrmFactReturnEntry)(Sub() J.Click(H, "radMenuItem2"),
