@@ -59,8 +59,9 @@ Public Class ZenriRiaJobs2Tests
         Loop
     End Sub
 
-    ' A promotion (ليست جوايز و تخفيفات, new) of supplier 9431: 2 or more of Z9401 on a line earn one Z9402 to be chosen; approved, an order of 3 x Z9401
-    ' offers it in the prize-choice dialog and the order keeps the prize ticked there. A condition without its amount is refused first.
+    ' A promotion (ليست جوايز و تخفيفات, new) of supplier 9431: 2 or more of Z9401 on a line earn one Z9402 to be chosen; approved, its condition is found
+    ' on the "مرور جوایز و تخفیفات" page by its search with no kind ticked, and an order of 3 x Z9401 offers it in the prize-choice dialog and the
+    ' order keeps the prize ticked there. A condition without its amount is refused first.
     <Fact>
     Public Sub PromotionGivesTheChosenPrizeOnAnOrder()
         Parties()
@@ -102,6 +103,10 @@ Public Class ZenriRiaJobs2Tests
                     G.Row = Enumerable.Range(0, G.RowCount).Single(Function(I) Convert.ToString(G.GetRow(I).Cells("SupplierID").Value) = "9431")
                     Yes(Sub() J.Click(H, "radMenuItem7"))
                     Loaded(G)
+                    Members.Field(H, "radPageView1").SelectedPage = Members.Field(H, "radPageViewPage2")
+                    Assert.Empty(Dialogs.Answering(Sub() J.Click(H, "btnOk")))
+                    Dim Found = CType(CType(Members.Field(H, "gridCondition"), Janus.Windows.GridEX.GridEX).DataSource, DataTable)
+                    Assert.Equal({"2"}, Found.Rows.Cast(Of DataRow).Select(Function(R) Convert.ToString(R("Amount"))))
                 End Sub)
             Assert.Equal({"1 2 Z9401 2 Z9402 1"}, J.Rows("Select h.PromotionStatus, c.Amount, b.GoodCode, p.PrizeType, d.GoodCode, d.PrizeQty From S_PromotionHeader h Join S_PromotionConditions c On c.PromotionID = h.PromotionID" &
                                                         " Join S_PromotionConditionBasket b On b.ConditionID = c.ConditionID Join S_PromotionPrizeHeader p On p.ConditionID = c.ConditionID Join S_PromotionPrizeDetails d On d.PrizeID = p.PrizeID Where h.SupplierID = 9431"))
