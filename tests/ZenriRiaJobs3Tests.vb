@@ -167,12 +167,12 @@ Public Class ZenriRiaJobs3Tests
         Return CType(Members.Field(F, Name), Janus.Windows.GridEX.GridEX)
     End Function
 
-    ' فروش مراکز توزیع: centre 1's one invoice of 5 goods for 7000, all of the day's sales.
+    ' فروش مراکز توزیع: centre 1's one invoice (and no return invoice) of 5 goods for 7000, all of the day's sales.
     <Fact>
     Public Sub CentresSalesReportSumsTheInvoice()
         SuppliedAndInvoiced()
         Report(Of ZenriRia.DistributionSystem.Reports.Sales.FrmRptSalesOverInv)("فروش مراکز توزیع", Sub(R) Return,
-            Sub(R) Assert.Equal({"1 1 5 7000 100"}, Lines(Grid(R, "gridInv"), "InvCode", "CountFact", "SumAmount", "SumPrice", "SalePer")))
+            Sub(R) Assert.Equal({"1 1 0 5 7000 100"}, Lines(Grid(R, "gridInv"), "InvCode", "CountFact", "CountFactRet", "SumAmount", "SumPrice", "SalePer")))
     End Sub
 
     ' گزارش فروش کالا: each good sold with its supplier, Z9402 (4000) ranked above Z9401 (3000) by price.
