@@ -168,6 +168,8 @@ f.StrDate between  '" + QuoteLiteral(startdate.TextDate) + "' and '" + QuoteLite
         /// </summary>
         private void radMenuItem8_Click(object sender, EventArgs e)
         {
+            if (gridBasket.CurrentRow == null || gridBasket.GetValue("FactNo") == null)
+                return;
             // Show the report
             DocReport.WindowShowPrintSetupBtn = true;
             DocReport.ReportFileName = Application.StartupPath.ToString() +
