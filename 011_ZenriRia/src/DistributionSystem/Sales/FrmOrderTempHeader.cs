@@ -183,6 +183,8 @@ WHERE t1.TypeNo=1805  and (t1.invcode in (select invcode from @inv )) and StrDat
         /// </summary>
         private void radButton3_Click(object sender, EventArgs e)
         {
+            if (gridBasket.CurrentRow == null || gridBasket.CurrentRow.RowType != Janus.Windows.GridEX.RowType.Record)
+                return;
             FrmOrderTempEntry frm = new FrmOrderTempEntry();
             frm.showtype = 3;
             frm.orderid = int.Parse(gridBasket.GetValue("idGRDB").ToString());
