@@ -585,6 +585,11 @@ namespace ZenriRia
                         }
                         else
                         {
+                            maxDay = pc.GetDaysInMonth(int.Parse(txtYear.Text), int.Parse(txtMonth.Text));
+                            if (int.Parse(txtDay.Text) > maxDay)
+                            {
+                                txtDay.Text = maxDay.ToString();
+                            }
                             txtMonth.Focus();
                             SetDateTime();
                         }
