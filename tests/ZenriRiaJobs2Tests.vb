@@ -173,13 +173,14 @@ Public Class ZenriRiaJobs2Tests
                                                   " Join S_SalesLimitationDetails d On d.LimitID = l.LimitID Where g.GoodCode Like N'Z94%'"))
     End Sub
 
-    ' A customer request (مدیریت درخواست های مشتری ..., new) without goods is refused; with 3 x Z9401 and 1 x Z9402 it is saved, listed for customer 9401 and printed as a pro-forma.
+    ' A customer request (مدیریت درخواست های مشتری ...): edit, delete and view with no row listed do nothing; new, without goods it is refused; with 3 x Z9401 and 1 x Z9402 it is saved, listed for customer 9401 and printed as a pro-forma.
     <Fact>
     Public Sub RequestIsSavedListedAndPrintedAsAProForma()
         Parties()
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodRDBaseTemp Where GoodCode Like N'Z94%' Delete From GRDBHeaderTemp Where DetailCode1 = 9401"))
         J.Screen(Of FrmOrderTempHeader)("مدیریت درخواست های مشتری (چاپ پیش فاکتور بدون کنترل موجودی)",
             Sub(H)
+                Assert.Empty(Dialogs.Answering(Sub() Array.ForEach({"radMenuItem3", "radMenuItem4", "radMenuItem5"}, Sub(B) J.Click(H, B))))
                 Dialogs.Answering(Of FrmOrderTempEntry)(Sub() J.Click(H, "radMenuItem2"),
                     Sub(E)
                         E.DSID = "1" : E.Customer = "9401" : E.VisitorID = "9402"

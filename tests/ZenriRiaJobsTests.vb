@@ -93,7 +93,8 @@ Public Class ZenriRiaJobsTests
         Return CInt(Rows("Select FactNo From Fact Where TypeNo = 12 And DetailCode1 = 9401")(0))
     End Function
 
-    ' The invoice list (مدیریت فاکتورهای فروش): today's invoices of the customer typed, its lines on view, its print previews its rows.
+    ' The invoice list (مدیریت فاکتورهای فروش): view and print with no row do nothing; today's invoices of the customer typed, its lines on view, its print previews
+    ' its rows, centre 1 typed keeps it; its start date's year 1399/12/30 stepped up with the arrow key gives 1400/12/29, a cleared year steps nothing.
     <Fact>
     Public Sub InvoiceListShowsViewsAndPrintsTheInvoice()
         Parties()
@@ -101,6 +102,8 @@ Public Class ZenriRiaJobsTests
         Screen(Of FrmFactHeader)("مدیریت فاکتورهای فروش",
             Sub(F)
                 Dim G = CType(Members.Field(F, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(F, "radMenuItem5"), ToolStripItem).PerformClick()))
+                Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(F, "radMenuItem8"), ToolStripItem).PerformClick()))
                 CType(Members.Field(F, "ucCustomer"), UCSelector).ID = "9401"
                 CType(Members.Field(F, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
                 CType(Members.Field(F, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
@@ -120,6 +123,16 @@ Public Class ZenriRiaJobsTests
                 Dim T = CType(V.Controls.OfType(Of DataGridView).Single.DataSource, DataTable)
                 V.Close()
                 Assert.Equal({"Z9401 3", "Z9402 2"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Format("{0} {1}", R("GoodCode"), R("Amount"))).ToArray)
+                CType(Members.Field(F, "ucDS"), UCSelector).ID = "1"
+                Assert.Empty(Dialogs.Answering(Sub() CType(Members.Field(F, "radMenuItem1"), ToolStripItem).PerformClick()))
+                Assert.Equal(1, G.RowCount)
+                Dim Cal = CType(Members.Field(F, "startdate"), JALNETIXCalendar), Y = CType(Members.Field(Cal, "txtYear"), TextBox)
+                Cal.TextDate = "1399/12/30"
+                Members.Invoke(Y, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                Members.Invoke(Y, "OnKeyDown", New KeyEventArgs(Keys.Up))
+                Assert.Equal("1400/12/29", Cal.TextDate)
+                Y.Text = ""
+                Members.Invoke(Y, "OnKeyDown", New KeyEventArgs(Keys.Up))
             End Sub)
     End Sub
 
@@ -241,7 +254,7 @@ Public Class ZenriRiaJobsTests
             End Sub)
     End Sub
 
-    ' مدیریت فاکتورهای برگشتی, new: of the invoice picked by centre and customer, 4 x Z9401 is refused (3 sold), 1 x Z9401 is taken back: a return
+    ' مدیریت فاکتورهای برگشتی, new: OK before an invoice is picked does nothing; of the invoice picked by centre and customer, 4 x Z9401 is refused (3 sold), 1 x Z9401 is taken back: a return
     ' invoice (13) of 1 x 1000 with its receipt (1810) of the good, listed against the invoice; deleting it leaves nothing of it.
     <Fact>
     Public Sub PartOfAnInvoiceIsReturnedAndTheReturnDeleted()
@@ -251,6 +264,7 @@ Public Class ZenriRiaJobsTests
             Sub(H)
                 Dialogs.Answering(Of FrmFactReturnEntry)(Sub() Click(H, "radMenuItem2"),
                     Sub(E)
+                        Assert.Empty(Dialogs.Answering(Sub() Click(E, "btnOk")))
                         CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
                         CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
                         Dim C = CType(Members.Field(E, "cmbFact"), ComboBox)
@@ -332,7 +346,8 @@ Public Class ZenriRiaJobsTests
         Assert.Equal({"9401 1"}, Rows("Select CustomerID, OpStatus From S_CustomerDenyToPromotion Where CustomerID = 9401"))
     End Sub
 
-    ' مدیریت ممنوعیت برگشت کالا, new: Z9401 may not be taken back from centre 1; a return of it from 9401's invoice is refused at saving, with nothing saved.
+    ' مدیریت ممنوعیت برگشت کالا, new: Z9401 may not be taken back from centre 1, listed over a range around it; a return of it from 9401's invoice is refused at
+    ' saving, also once its quantity is cleared after the check, with nothing saved.
     <Fact>
     Public Sub ReturnOfABannedGoodIsRefused()
         Parties()
@@ -346,8 +361,13 @@ Public Class ZenriRiaJobsTests
                         Pick(Btn(D, "انتخاب کالا"), "Z9401")
                         Btn(D, "ثبت").PerformClick()
                     End Sub)
+                CType(Members.Field(H, "startdate"), JALNETIXCalendar).TextDate = "1300/01/01"
+                CType(Members.Field(H, "enddate"), JALNETIXCalendar).TextDate = "1499/12/29"
+                Click(H, "radMenuItem1")
+                Dim P = CType(Members.Field(H, "gridProd"), Janus.Windows.GridEX.GridEX)
+                Assert.Contains("Z9401", Enumerable.Range(0, P.RowCount).Select(Function(I) CStr(P.GetRow(I).Cells("GoodCode").Value)))
             End Sub)
-        Dim Msgs As List(Of String) = Nothing
+        Dim Msgs, Cleared As List(Of String)
         Screen(Of FrmFactReturnHeader)("مدیریت فاکتورهای برگشتی",
             Sub(H)
                 Dialogs.Answering(Of FrmFactReturnEntry)(Sub() Click(H, "radMenuItem2"),
@@ -355,13 +375,17 @@ Public Class ZenriRiaJobsTests
                         CType(Members.Field(E, "ucDS"), UCSelector).ID = "1"
                         CType(Members.Field(E, "ucCustomer"), UCSelector).ID = "9401"
                         Dim G = CType(Members.Field(E, "gridFactProd"), Janus.Windows.GridEX.GridEX)
-                        G.GetRow(Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")).Cells("RetQty").Value = 1
+                        Dim Qty = G.GetRow(Enumerable.Range(0, G.RowCount).Single(Function(I) CStr(G.GetRow(I).Cells("GoodCode").Value) = "Z9401")).Cells("RetQty")
+                        Qty.Value = 1
                         Dialogs.Answering(Sub() Click(E, "btnCheck"))
                         Msgs = Dialogs.Answering(Sub() Click(E, "btnOk"))
+                        Qty.Value = DBNull.Value
+                        Cleared = Dialogs.Answering(Sub() Click(E, "btnOk"))
                         E.Close()
                     End Sub)
             End Sub)
         Assert.Equal({"کالای ممنوع برای مرجوعی موجود می باشد لطفا کالاهای ممنوع مشاهده و از لیست مرجوعی ها حدف گردد. "}, Msgs)
+        Assert.Equal(Msgs, Cleared)
         Assert.Empty(Rows("Select 1 From Fact Where TypeNo = 13 And DetailCode1 = 9401"))
     End Sub
 

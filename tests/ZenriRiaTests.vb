@@ -94,7 +94,7 @@ Public Class ZenriRiaTests
         Assert.Equal({"1801 9301 Z9301 3 1000"}, Rows("Select h.TypeNo, h.DetailCode1, b.GoodCode, b.Amount, b.Fee From GRDBHeader h Join GoodRDBase b On b.TypeNo = h.TypeNo And b.FinancYear = h.FinancYear And b.RDBaseNo = h.RDBaseNo Where h.TypeNo = 1801 And h.BaseNo = " & No & " And h.DetailCode1 = 9301"))
         Assert.Equal({"True"}, Rows("Select CompFlag From GRDBHeader Where TypeNo = 1805 And DetailCode1 = 9301 And RDBaseNo = " & No))
     End Sub
-    ' Invoice of a checked approved request: a sale invoice (12) of the request with its rows, and the request's credit flag set.
+    ' Invoice of a checked approved request, its settlement set to "نامشخص" (none): a sale invoice (12) of the request with its rows, and the request's credit flag set.
     <Fact>
     Public Sub InvoiceIsIssuedForTheApprovedRequest()
         Parties()
@@ -103,6 +103,7 @@ Public Class ZenriRiaTests
         Dim Ok = CInt(Rows("Select RDBaseNo From GRDBHeader Where TypeNo = 1801 And DetailCode1 = 9301")(0))
         Manager(Sub(M, G)
                     G.CurrentRow.Cells(1).Value = True
+                    G.CurrentRow.Cells("TGCode").Value = DBNull.Value
                     Dialogs.Answering(Sub() Members.Invoke(M, "radMenuItem13_Click", Nothing, EventArgs.Empty))
                 End Sub, Ok, "gridOkOrder", "radMenuRetMain_Click")
         Assert.Equal({"12 9302 Z9301 3 1000 3000"}, Rows("Select f.TypeNo, f.DetailCode2, i.GoodCode, i.Amount, i.Fee, f.FactPrice From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Join GRDBHeader h On h.idGRDB = f.idGRDB Where h.TypeNo = 1801 And f.DetailCode1 = 9301"))
