@@ -278,6 +278,7 @@ MyErrorHnd:
         Dim sqlstr As String
         sqlstr = "AstAccCode = " & SqlNumber(TxtDepAstCode.Text)
         Dim dt As DataTable = UseX("A_AstAccIdent", sqlstr, Nothing, "", 0, 200, False, 3600)
+        If dt Is Nothing OrElse SqlError < 0 Then Exit Sub
         If dt.Rows.Count = 0 Then
             JMPUB.Message.Msg("اين حساب تعريف نشده است.", MsgBoxStyle.OkOnly)
             TxtDepAstCode.Text = ""
@@ -303,6 +304,7 @@ MyErrorHnd:
         Dim sqlstr As String
         sqlstr = "AstAccCode = " & SqlNumber(TxtCalcAstCode.Text)
         Dim dt As DataTable = UseX("A_AstAccIdent", sqlstr, Nothing, "", 0, 200, False, 3600)
+        If dt Is Nothing OrElse SqlError < 0 Then Exit Sub
         If dt.Rows.Count = 0 Then
             JMPUB.Message.Msg("اين حساب تعريف نشده است.", MsgBoxStyle.OkOnly)
             TxtCalcAstCode.Text = ""
@@ -344,6 +346,7 @@ MyErrorHnd:
         Dim sqlstr As String
         sqlstr = "AstAccCode = " & SqlNumber(TxtClrAstCode.Text)
         Dim dt As DataTable = UseX("A_AstAccIdent", sqlstr, Nothing, "", 0, 200, False, 3600)
+        If dt Is Nothing OrElse SqlError < 0 Then Exit Sub
         If dt.Rows.Count = 0 Then
             JMPUB.Message.Msg("اين حساب تعريف نشده است.", MsgBoxStyle.OkOnly)
             TxtClrAstCode.Text = ""
@@ -360,6 +363,7 @@ MyErrorHnd:
         Dim sqlstr As String
         sqlstr = "AstAccCode = " & SqlNumber(TxtSaleAstCode.Text)
         Dim dt As DataTable = UseX("A_AstAccIdent", sqlstr, Nothing, "", 0, 200, False, 3600)
+        If dt Is Nothing OrElse SqlError < 0 Then Exit Sub
         If dt.Rows.Count = 0 Then
             JMPUB.Message.Msg("اين حساب تعريف نشده است.", MsgBoxStyle.OkOnly)
             TxtSaleAstCode.Text = ""
@@ -377,6 +381,7 @@ MyErrorHnd:
         Dim sqlstr As String
         sqlstr = "AstAccCode = " & SqlNumber(TxtModAstCode.Text)
         Dim dt As DataTable = UseX("A_AstAccIdent", sqlstr, Nothing, "", 0, 200, False, 3600)
+        If dt Is Nothing OrElse SqlError < 0 Then Exit Sub
         If dt.Rows.Count = 0 Then
             JMPUB.Message.Msg("اين حساب تعريف نشده است.", MsgBoxStyle.OkOnly)
             TxtModAstCode.Text = ""
