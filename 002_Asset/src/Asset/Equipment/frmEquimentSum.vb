@@ -83,7 +83,6 @@ Public Class frmEquimentSum
             Dim opt As New DevExpress.XtraPrinting.XlsExportOptions
             opt.TextExportMode = DevExpress.XtraPrinting.TextExportMode.Text
             opt.SheetName = "Sheet1"
-            address = address.Replace("\", "\\")
             dgvEquiment.ExportToXls(address, opt)
         End If
     End Sub
