@@ -260,7 +260,7 @@ Partial Class FrmImportDlv
         '
         'OpenFileDialogExcel
         '
-        Me.OpenFileDialogExcel.DefaultExt = "*.XlSX|*.XLS"
+        Me.OpenFileDialogExcel.DefaultExt = "xlsx"
         Me.OpenFileDialogExcel.Filter = "Excel|*.Xls|Excel 2007|*.Xlsx"
         Me.OpenFileDialogExcel.Title = "تعیین مسیر فایل اکسل"
         '
