@@ -596,13 +596,13 @@ Partial Class frmImportData
         '
         'OpenFileDialogExcel
         '
-        Me.OpenFileDialogExcel.DefaultExt = "*.XlSX|*.XLS"
+        Me.OpenFileDialogExcel.DefaultExt = "xls"
         Me.OpenFileDialogExcel.Filter = "Excel|*.Xls|Excel 2007|*.Xlsx"
         Me.OpenFileDialogExcel.Title = "تعیین مسیر فایل اکسل"
         '
         'SaveFileDialogExcel
         '
-        Me.SaveFileDialogExcel.DefaultExt = "*.xls"
+        Me.SaveFileDialogExcel.DefaultExt = "xls"
         Me.SaveFileDialogExcel.FileName = "AssetExportData"
         Me.SaveFileDialogExcel.Filter = "Excel|*.Xls"
         '
