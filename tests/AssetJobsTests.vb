@@ -93,7 +93,7 @@ Public Class AssetJobsTests
                         DateConvert.DtoN("1405/01/01") & ", " & DateConvert.DtoN("1405/01/01") & ", 1, " & Cost & ", " & Cost & ", 0, " & Cost & ", N'" & Method & "', " & Life & ", " & Rate & ")")
     End Sub
 
-    ' A unit and an asset name added on the base lists screen (an empty name refused); a class with its three accounts added on the class tree.
+    ' A unit and an asset name added on the base lists screen (an empty name refused); a class with its three accounts (no category) added on the class tree.
     <Fact>
     Public Sub BaseListsAndAnAssetClassWithItsAccountsAreSaved()
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From As_BaseJldw Where jldw = N'دستگاه آزمون' Delete From Good Where CatCode = 9401 Delete From As_BaseZclb Where zclb = N'رايانه ها'"))
@@ -128,6 +128,8 @@ Public Class AssetJobsTests
             Assert.Equal("رايانه ها", Tree.Nodes(0).Nodes.Cast(Of TreeNode).Last.Text)
         End Sub)
         Assert.Equal("12101 12201 81201 روش خط مستقيم (خط مستقيم) 5", Rows("Select asset, disposetotal, disposecost, zjff, nx From As_BaseZclb Where zclb = N'رايانه ها'"))
+        ' no category picked: none is stored (not the text NULL)
+        Assert.Equal("-", Rows("Select IsNull(category, N'-') From As_BaseZclb Where zclb = N'رايانه ها'"))
     End Sub
 
     ' Two assets registered on the plate the screen makes for the cost centre (a detail account of class type 4 entered on 013); a repeated plate is refused.
@@ -191,7 +193,7 @@ Public Class AssetJobsTests
                     " Where D.SystemCode = 15 And D.DocDesc Like N'" & Desc & "%' Order By I.DebtPrice Desc, I.AstAccCode")
     End Function
 
-    ' A repair of plate 101 from its edit screen posts its voucher (asset against the repairer) and raises its cost; a zero amount is refused.
+    ' A repair of plate 101 from its edit screen posts its voucher (asset against the repairer) and raises its cost; a zero amount is refused. Returned later from its row, the cost goes back.
     <Fact>
     Public Sub RepairPostsItsVoucherAndRaisesTheCost()
         Ui.Run(Sub()
@@ -219,6 +221,20 @@ Public Class AssetJobsTests
         Assert.Equal("12101  1000000 0 | 12301 1001 0 1000000", Voucher("الحاق"))
         Assert.Equal("101 1000000 1001", Rows("Select bh, Price, detailcode From AS_RepairLog"))
         Assert.Equal("5000000 5000000", Rows("Select zcyz, zcjz From As_zcMain Where bh = N'101'"))
+        ' The screen opened again, the amount box emptied and the repair returned from its row: the reversal gives the cost back.
+        OnAsset("101", Sub(F)
+            Press(F, "اصلاح و سند دارایی")
+            Dim U = Opened(Of Asset.Asset.Equipment.frmEquipmentUpdate)()
+            Try
+                Press(U, "الحاق یا تعمیرات")
+                Dim T = Application.OpenForms.OfType(Of Asset.Asset.Equipment.frmEquipmentTamir).Last
+                Box(Of Control)(T, "txtTamir").Text = ""
+                Assert.Equal({"مطمین هستید؟", " ! سند برگشت انتقال با موفقیت  زده شد "}, Shown(Sub() Click(T, "BtnRet")))
+            Finally
+                U.Close()
+            End Try
+        End Sub)
+        Assert.Equal("4000000 4000000", Rows("Select zcyz, zcjz From As_zcMain Where bh = N'101'"))
     End Sub
 
     ' Plate 102 sold from the main window's dispose screen: its voucher takes the cost and accumulated depreciation out against the buyer,
@@ -275,7 +291,7 @@ Public Class AssetJobsTests
         Assert.Equal("", Rows("Select bh From As_zcCalc"))
         Assert.Equal("", Voucher("استهلاک"))
     End Sub
-    ' Credit days of two customers of a detail class for two goods of a goods group: loaded, set, saved, then one cleared; an empty class is refused.
+    ' Credit days of two customers of a detail class for two goods of a goods group: loaded, set, saved, then one cleared; an empty class is refused, a letter typed into a cell too.
     <Fact>
     Public Sub InvoiceCreditDaysAreSetPerCustomerAndGood()
         FreshDbJobsTests.Classed(95, "مشتريان آزمون", 2)
@@ -293,6 +309,9 @@ Public Class AssetJobsTests
             Box(Of Control)(F, "txtCredit").Text = "0"
             Assert.Empty(Shown(Sub() Click(F, "CmdRet")))
             Assert.Equal({"9501 95001", "9501 95002", "9502 95001", "9502 95002"}, Enumerable.Range(1, G.Rows - 1).Select(Function(R) G.get_TextMatrix(R, 1) & " " & G.get_TextMatrix(R, 3)).ToArray)
+            G.Select(1, 5)
+            Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("a"c))
+            Assert.Null(G.Editor)
             G.set_TextMatrix(1, 5, "30")
             G.set_TextMatrix(4, 5, "45")
             Assert.Equal({"عمليات انجام شد"}, Shown(Sub() Click(F, "CmdSave")))
