@@ -11,7 +11,7 @@ Public Class AssetJobs3Tests
         Return BuyConfigJobsTests.Rows(Sql)
     End Function
 
-    ' Two currencies entered on the rates screen (the first row stands as the base until another is ticked); a row without a rate is not saved.
+    ' Two currencies entered on the rates screen (the first row stands as the base until another is ticked); a row without a rate is not saved; a letter typed into a rate cell is refused.
     ' The second ticked with the space key as the base (its rate to the base becomes 1, the first is unticked and given its rate to the new base).
     ' Then the older currency screen renames one and deletes the other.
     <Fact>
@@ -19,6 +19,9 @@ Public Class AssetJobs3Tests
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From A_Arz"))
         AssetJobsTests.Screen("اموال", "معرفي نرخ ارز", Sub(F)
             Dim G = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "fglist")
+            G.Select(1, 3)
+            Members.Invoke(G, "OnKeyPress", New KeyPressEventArgs("a"c))
+            Assert.Null(G.Editor)
             For Each Cell In {"1 1 840", "1 2 دلار", "1 4 USD", "2 1 978", "2 2 يورو", "2 4 EUR", "2 5 1.08"}
                 Dim P = Cell.Split(" "c)
                 BuyConfigJobsTests.Typed(G, CInt(P(0)), CInt(P(1)), P(2))
