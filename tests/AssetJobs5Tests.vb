@@ -3,7 +3,7 @@ Imports Xunit
 ' 002_Asset ("اموال"), further jobs (fifth file).
 Public Class AssetJobs5Tests
     ' Depreciation over a range typed into the first group "بازه محاسبات" of its ribbon page, which is wider than the screen: each group of the page
-    ' is scrolled into sight; two straight-line assets in use from 1405/01/01 (over 5 years) are ticked for the range typed, 1405/01/11-1405/01/31, and listed with its 21 days.
+    ' is scrolled into sight; two straight-line assets in use from 1405/01/01 (over 5 years) are ticked for the range typed, 1405/01/11-1405/01/31, and listed with its 21 days; one unticked, only the other's charge is saved.
     <Fact>
     Public Sub DepreciationRangeIsTypedIntoTheRibbonsFirstGroup()
         Dim Accounts As New AssetJobsTests
@@ -35,7 +35,11 @@ Public Class AssetJobs5Tests
             Assert.Equal({True, True}, Shown.Rows.Cast(Of DataGridViewRow).Select(Function(R) CBool(R.Cells(0).FormattedValue)).ToArray)
             Dim G1 = CType(Members.Field(F, "_dgvEquiment"), DevExpress.XtraGrid.Views.Grid.GridView)
             Assert.Equal({"301 21 42,000 3,608,000", "302 21 21,000 1,804,000"}, Enumerable.Range(0, G1.RowCount).Select(Function(I) String.Join(" ", {"bh", "day", "price", "newprice"}.Select(Function(C) G1.GetRowCellDisplayText(I, C)))).ToArray)
+            ' 302 unticked after the pre-calculation: only 301's charge is saved.
+            G1.SetRowCellValue(1, "sel", False)
+            Assert.Equal({" محاسبه و اسناد حسابداری با موفقیت ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "ذخیره و صدور سند استهلاک")))
         End Sub)
+        Assert.Equal("301 42000", BuyConfigJobsTests.Rows("Select bh, ljzj From As_zcCalc"))
     End Sub
 
     Private Shared Function All(ByVal F As Control) As IEnumerable(Of Control)
