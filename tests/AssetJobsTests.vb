@@ -238,7 +238,7 @@ Public Class AssetJobsTests
     End Sub
 
     ' Plate 102 sold from the main window's dispose screen: its voucher takes the cost and accumulated depreciation out against the buyer,
-    ' the asset leaves the register and shows in the disposal list; an empty buyer is refused.
+    ' the asset leaves the register and shows in the disposal list; an empty buyer is refused. Two sales ticked are returned at once.
     <Fact>
     Public Sub SalePostsItsVoucherAndTakesTheAssetOffTheRegister()
         Ui.Run(Sub()
@@ -265,6 +265,28 @@ Public Class AssetJobsTests
         Assert.Equal("61201 1001 2500000 0 | 12201  1000000 0 | 12101  0 3000000 | 81301  0 500000", Voucher("فروش"))
         Assert.Equal("", Rows("Select bh From As_zcMain Where bh = N'102'"))
         Assert.Equal("فروش 102 2500000", Rows("Select C.qlfs, C.bh, S.valdispose From As_zcClear C Join As_AssetSaleLog S On S.bh = C.bh"))
+        ' Plate 103 sold the same way; then both sales listed, ticked and returned at once: both plates come back on the register.
+        Ui.Run(Sub() AssetSeeded("103", "كمد", "اثاثيه آزمون", "روش خط مستقيم (خط مستقيم)", 5, 0, 1000000))
+        OnAsset("103", Sub(F)
+            Press(F, "انتقال و حذف دارایی")
+            Dim C = Application.OpenForms.OfType(Of Asset.Asset.Equipment.frmEquipmentClear).Last
+            Try
+                Box(Of DevExpress.XtraEditors.LookUpEdit)(C, "cmbQlfs").EditValue = "فروش"
+                Box(Of Control)(C, "txtSccj").Text = "1001"
+                Members.Invoke(Box(Of Control)(C, "txtSccj"), "OnLeave", EventArgs.Empty)
+                Assert.Equal({"اسقاط یا فروش دارایی ثابت انجام شد!"}, Shown(Sub() Click(C, "BtnClear")))
+                Click(C, "BtnRet")
+                Dim G = CType(Prop(C, "EqList"), DevExpress.XtraGrid.Views.Grid.GridView)
+                For I = 0 To G.RowCount - 1
+                    G.SetRowCellValue(I, "sel", True)
+                Next
+                Box(Of Control)(C, "TxtDateRet").Text = "1405/03/10"
+                Assert.Equal({"عملیات برگشت با موفقیت انجام شد", "عملیات برگشت با موفقیت انجام شد"}, Shown(Sub() Click(C, "BtnDel")))
+            Finally
+                C.Close()
+            End Try
+        End Sub)
+        Assert.Equal("102 | 103", Rows("Select bh From As_zcMain Order By bh"))
     End Sub
     ' Depreciation to 1405/03/31 of a straight-line asset (3,650,000 over 5 years: 2,000 a day for 93 days) and a declining one (20% of 1,000,000 a year):
     ' saved with one voucher for their class and cost centre, then the last voucher reversed, which gives the values back.
