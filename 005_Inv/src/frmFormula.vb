@@ -3,8 +3,8 @@ Imports JMPUB
 Friend Class frmFormula
 	Inherits DevExpress.XtraEditors.XtraForm
     ''' <summary>
-    ''' Flags rows added in this session, indexed by the row's ID from column 6, so only IDs 0 to
-    ''' 1000 can be tracked.
+    ''' Flags rows added in this session, indexed by the row's ID from column 6; it grows past 1000
+    ''' when a new row's ID needs it.
     ''' </summary>
     Private NewRow(1000) As Boolean
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
@@ -74,7 +74,7 @@ Friend Class frmFormula
         Next i
         cmdSave.Enabled = False
         ' After saving, every row counts as existing, so a later save updates rather than inserts.
-        For j = 0 To 1000
+        For j = 0 To UBound(NewRow)
             NewRow(j) = False
         Next j
         For Each failedId As Short In failedIds
@@ -126,6 +126,7 @@ Friend Class frmFormula
                 End If
             Next j
             fg_I_GoodSource.set_TextMatrix(Row, 6, CStr(m_ID + 1))
+            If m_ID + 1 > UBound(NewRow) Then ReDim Preserve NewRow(m_ID + 1)
             NewRow(CShort(fg_I_GoodSource.get_TextMatrix(Row, 6))) = True
         End If
     End Sub
