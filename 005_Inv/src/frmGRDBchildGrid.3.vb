@@ -222,7 +222,7 @@ L1:
             ' اگر کلید فشرده شده یک عدد یا حرف بود
             e.Handled = True
             txtFind.Text = txtFind.Text & e.KeyChar
-        ElseIf e.KeyChar = Convert.ToChar(Keys.Back) Or e.KeyChar = Convert.ToChar(Keys.Delete) Then
+        ElseIf e.KeyChar = Convert.ToChar(Keys.Back) Or e.KeyChar = ChrW(127) Then
             ' اگر کلید فشرده شده از نوع پاک کردن بود
             e.Handled = True
             If txtFind.TextLength > 0 Then txtFind.Text = ""
