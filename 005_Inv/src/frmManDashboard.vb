@@ -122,6 +122,7 @@ ViewErr:
         If Retint < 0 Then GoTo ViewErr
 
         tran.Commit()
+        tran = Nothing
 
         OutCall()
         MsgBox("حذف ردیف انچام شد ")
