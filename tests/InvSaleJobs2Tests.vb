@@ -106,7 +106,7 @@ Public Class InvSaleJobs2Tests
         Assert.Equal({"3000", "4000"}, ZenriRiaJobsTests.Rows("Select FactPrice From Fact Where TypeNo = 12 And DetailCode1 = 9403 Order By FactPrice"))
     End Sub
     ' Batches (frmBatch): a good's batch is refused without its number, saved once confirmed with its description, code and
-    ' Jalali expiry date, found again by its number, and Ctrl+D shows its dates in the Gregorian calendar.
+    ' Jalali expiry date (its empty test and contract dates stored as none), found again by its number, and Ctrl+D shows its dates in the Gregorian calendar.
     <Fact>
     Public Sub BatchIsSavedFoundAgainAndShownInGregorian()
         Ui.Run(Sub()
@@ -131,8 +131,8 @@ Public Class InvSaleJobs2Tests
                                  Members.Invoke(C(F, "mseExpireDate"), "OnKeyDown", New KeyEventArgs(Keys.D))
                                  Assert.Equal("2027/09/22", C(F, "mseExpireDate").Text)
                              End Sub)
-        Ui.Run(Sub() Assert.Equal({"1405 سري بهار U-9181 " & DateConvert.DtoN("1406/06/31") & " 1406/06/31 2027/09/22"},
-                                  SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181").Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
+        Ui.Run(Sub() Assert.Equal({"1405 سري بهار U-9181 " & DateConvert.DtoN("1406/06/31") & " 1406/06/31 2027/09/22 0 0"},
+                                  SQLLib.SelectX("Select FinancYear, BatchDsc, UID, ExpireDate, strExpireDate, UK_strExpireDate, IsNull(TestDate, 0), IsNull(ConstractDate, 0) From G_GoodBatch Where GoodCode = N'1002' And BatchNo = 9181").Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray))
     End Sub
     ' Save-as of a warehouse receipt (013 frmGoodInOut's save-as opens 005 frmGoodInOutSaveAs): a number already taken is refused;
     ' the type and the new number chosen in the dialog are handed to the receipt on screen.

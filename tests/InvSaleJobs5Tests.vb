@@ -87,6 +87,13 @@ Public Class InvSaleJobs5Tests
                                  Assert.Equal({"QZM1A6380120260001 6269179000004 -", "QZM1A6380220260001 6269179000005 True", "QZM1A638320260001 6269179000006 False",
                                                "QZM1A6400120260001 6269179000007 True", "QZM1A6400220260001 6269179000008 -", "QZM1A640320260001 6269179000009 -"}, Listed())
                                  Assert.Equal({" تعداد 2 کالا در سیستم ثبت گردید"}, Dialogs.Answering(Sub() C(F, "cmdSave").PerformClick()))
+                                 ' the six codes are made again with no ratio, then with a feature left unset too (one the category does not use)
+                                 C(F, "Ratio").Text = ""
+                                 Dialogs.Answering(Sub() C(F, "CmdNewGoodCode").PerformClick())
+                                 Assert.Equal(6, V.RowCount)
+                                 C(F, "_dcmSpec_11").EditValue = ""
+                                 Dialogs.Answering(Sub() C(F, "CmdNewGoodCode").PerformClick())
+                                 Assert.Equal(6, V.RowCount)
                                  C(F, "cmdExit").PerformClick()
                                  Assert.True(F.IsDisposed)
                              End Sub)
