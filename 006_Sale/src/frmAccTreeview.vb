@@ -171,7 +171,7 @@ Friend Class frmAccTreeview
                 mInsertTotal.Visible = False
                 mInsertAst.Visible = True
                 msep2.Visible = True
-            ElseIf Mid(Accnod.Node.Parent.Name, 1, 3) = "Ast" Then
+            ElseIf Mid(Accnod.Node.Parent.Name, 1, 1) = "T" Then
                 mInsertSubG.Visible = False
                 mInsertTotal.Visible = False
                 mInsertAst.Visible = False
