@@ -562,6 +562,14 @@ Public Class InvSaleJobsTests
                                  Assert.Equal({"ثبت با موفقیت انجام شد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                              End Sub)
         Assert.Equal({"12 2 02133334444"}, Rows("Select SharePer, VisitorPer, Tel From Inventory Where InvCode = 917"))
+        MainTests.FromRibbon("فروش", "اطلاعات تکمیلی شعب",
+                             Sub(F)
+                                 Dim P = CType(F, Sale.frmInvPer)
+                                 Assert.Equal({"ثبت با موفقیت انجام شد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                                 P.txtVisitorPer.Text = "3" ' after a save, the visitor's share alone changed is saved too
+                                 Assert.Equal({"ثبت با موفقیت انجام شد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
+                             End Sub)
+        Assert.Equal({"3"}, Rows("Select VisitorPer From Inventory Where InvCode = 917"))
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From Inventory Where InvCode = 917")) ' the login's branch list counts every branch
     End Sub
 
@@ -667,6 +675,9 @@ Public Class InvSaleJobsTests
                                                                                                                      A.cmdSave.PerformClick()
                                                                                                                  End Sub))
                                  Assert.Equal("119001", D.fgAccDetails.get_TextMatrix(1, 0))
+                                 D.cmdGrpType(1).Checked = True ' the second group (3) picked stays picked when the screen is activated again (a dialog closed)
+                                 Members.Invoke(D, "frmAccDefinition_Activated", D, EventArgs.Empty)
+                                 Assert.Equal("32", CStr(D.cmdSubGroup(0).Tag))
                                  D._cmdCat_2.Checked = True ' the third category has no groups: the first one's buttons go and cannot be deleted
                                  Assert.False(D.cmdGrpType(0).Visible)
                                  Assert.False(D._cmdDel_0.Enabled)

@@ -50,6 +50,8 @@ Public Class SaleDistTests
                                  Dim D = CType(F, Sale.frmDist)
                                  Dim R = Array.IndexOf(Load(D, "").Select(Function(L) L.Split(" "c)(0)).ToArray, "9201")
                                  D.GV.SetRowCellValue(R, "Sel", True)
+                                 D.CmbStatus.SelectedIndex = -1 : D.CmdStatusApply.PerformClick() ' no status chosen: none applied
+                                 Assert.NotEqual("0", Convert.ToString(D.GV.GetRowCellValue(R, "Status")))
                                  D.MskDistDate.Text = "1405/09/07" : D.CmbTahvilD.Text = "راننده الف" : D.CmbTahvilG.Text = "انباردار" : D.CmbStatus.SelectedIndex = 0
                                  Assert.Empty(Dialogs.Answering(Sub()
                                                                     D.CmdDistAply.PerformClick() : D.CmdTahvilD.PerformClick()
