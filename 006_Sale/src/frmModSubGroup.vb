@@ -121,8 +121,9 @@ RollBackHand:
             txtSubGroupCode.Text = subGrpCode
             txtSubgroupDesc.Text = dt.Rows(0)("subGrpDesc")
             ' The code is locked once an existing row is loaded, so an update cannot change the
-            ' key.
+            ' key, and saving updates that row, also when its code was typed in add mode.
             txtSubGroupCode.Enabled = False
+            st1 = JMPUB.Pub1.enmAccTreeComState.ComStateUpdate
         Else
             txtSubGroupCode.Enabled = True
         End If
