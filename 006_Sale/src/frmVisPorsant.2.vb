@@ -284,10 +284,6 @@ Partial Public Class frmVisPorsant
                         ' success.
                         If Rstr < -1 Then
                             GoTo Err_Save
-                        Else
-                            ' The document deletion commits before the rows are touched, so it
-                            ' stays deleted even if the later delete or inserts fail.
-                            TTrans.Commit()
                         End If
                     Else
                         Exit Sub
@@ -300,7 +296,8 @@ Partial Public Class frmVisPorsant
         MGrid.Enabled = False
         SplitMain.Enabled = False
 
-        TTrans = Pub1.MyCn.BeginTransaction
+        ' A document deletion above is already in this transaction and is rolled back with the rows.
+        If TTrans Is Nothing Then TTrans = Pub1.MyCn.BeginTransaction
 
         ' This delete and every row below share one transaction that commits after the last row,
         ' so a failure at any point rolls back the delete and all inserted rows.
