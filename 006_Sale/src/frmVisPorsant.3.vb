@@ -102,7 +102,7 @@ Partial Public Class frmVisPorsant
         savedia.Title = "ذخیره فایل اکسل"
         savedia.DefaultExt = "xlsx"
         savedia.OverwritePrompt = True
-        savedia.InitialDirectory = "%userprofile%\My Documents"
+        savedia.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         savedia.RestoreDirectory = True
 
         If savedia.ShowDialog() = DialogResult.OK Then
