@@ -302,7 +302,7 @@ errlabel:
         SaveFileDialog1.Title = title
         SaveFileDialog1.DefaultExt = SaveFormat
         SaveFileDialog1.OverwritePrompt = True
-        SaveFileDialog1.InitialDirectory = "%userprofile%\My Documents"
+        SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         SaveFileDialog1.RestoreDirectory = True
         If (SaveFileDialog1.ShowDialog() = DialogResult.OK) Then
             FileName = SaveFileDialog1.FileName
@@ -328,7 +328,7 @@ errlabel:
         LoadFileDialog1.Filter = filter
         LoadFileDialog1.Title = title
         LoadFileDialog1.DefaultExt = LoadFormat
-        LoadFileDialog1.InitialDirectory = "%userprofile%\My Documents"
+        LoadFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         LoadFileDialog1.RestoreDirectory = True
         If (LoadFileDialog1.ShowDialog() = DialogResult.OK) Then
             FileName = LoadFileDialog1.FileName
