@@ -62,6 +62,7 @@ Friend Class frmdetailgroupGoodFee
 	Private Sub GoodCode_Valid()
 		Dim DT As DataTable
 
+		If Groupcode.Enabled Then RetdetailGroup(Groupcode, GroupName)
 		If Len(Groupcode.Text) = 0 Then Exit Sub
 		GoodCode.Text = Trim(GoodCode.Text)
 		If Len(GoodCode.Text) = 0 Then Exit Sub
