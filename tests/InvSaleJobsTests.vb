@@ -366,24 +366,24 @@ Public Class InvSaleJobsTests
                      Rows("Select ID, description, PreparWeek, cof From I_GoodSource Where description Like N'منبع آزمون%' Order By ID"))
     End Sub
 
-    ' Sets (frmSetIntroduction): a code typed in the blank row is inserted; its name and date typed next are kept when the
-    ' user moves to another row; a code that is no number is refused.
+    ' Sets (frmSetIntroduction): a code typed in the blank row is inserted; its code changed and its name and date typed next
+    ' are kept when the user moves to another row; a code that is no number is refused.
     <Fact>
     Public Sub CompanySetIsInsertedThenNamedAndAWordCodeIsRefused()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID = 917")
+                   SQLLib.ExecuteX("Delete From S_CompanySets Where SetID In (917, 9170)")
                End Sub)
         MainTests.FromRibbon("فروش", "معرفي مجموعه ها",
                              Sub(F)
                                  Dim G = CType(F, Sale.frmSetIntroduction).vsfCompanySets
                                  Dim R As Integer = G.Rows - 1
-                                 Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "917")))
-                                 Typed(G, R, 2, "مجموعه شمال") : Typed(G, R, 3, "1405/02/01")
+                                 Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "9170")))
+                                 Typed(G, R, 1, "917") : Typed(G, R, 2, "مجموعه شمال") : Typed(G, R, 3, "1405/02/01")
                                  Assert.Empty(Dialogs.Answering(Sub() G.Select(1, 1)))
                                  Assert.Equal({"كد مجموعه بايد يك مقدار عددي باشد"}, Dialogs.Answering(Sub() Typed(G, G.Rows - 1, 1, "الف")))
                              End Sub)
-        Assert.Equal({"917 مجموعه شمال 1405/02/01"}, Rows("Select SetID, SetDesc, IntroductionDate From S_CompanySets Where SetID = 917"))
+        Assert.Equal({"917 مجموعه شمال 1405/02/01"}, Rows("Select SetID, SetDesc, IntroductionDate From S_CompanySets Where SetID In (917, 9170)"))
     End Sub
 
     ' Personnel of sets (frmPersonelSets): a customer's person typed by code into the chosen set's list shows his details and
@@ -402,7 +402,7 @@ Public Class InvSaleJobsTests
                                  P.dbcSets.SelectedValue = 918
                                  P.cmdRetrieve.PerformClick()
                                  Dim R As Integer = G.Rows - 1
-                                 Assert.Equal({"كد غير معتبر", "كد رابط بايد يك مقدار عددي باشد"}, Dialogs.Answering(Sub() Typed(G, R, 1, "99999")))
+                                 Assert.Equal({"كد غير معتبر"}, Dialogs.Answering(Sub() Typed(G, R, 1, "99999")))
                                  Assert.Empty(Dialogs.Answering(Sub() Typed(G, R, 1, "9181")))
                                  Assert.Equal("كريمي خريدار", G.TextMatrix(R, 2) & " " & G.TextMatrix(R, 3))
                              End Sub)
@@ -435,7 +435,7 @@ Public Class InvSaleJobsTests
         Assert.Equal({"1001 1500 1405/03/01"}, Rows("Select F.GoodCode, F.Fee, F.strExecutivDate From G_DetailGroupGoodFee F Join A_detailGroup D On D.groupId = F.groupId Where D.groupCode = 9175"))
     End Sub
 
-    ' A group's price of a good (frmdetailgroupGoodFee): a zero price is refused, a typed one is saved for the group; the pair
+    ' A group's price of a good (frmdetailgroupGoodFee): a price with no group or a zero price is refused, a typed one is saved for the group; the pair
     ' found again by its codes shows that price, and saving a new one changes it.
     <Fact>
     Public Sub GroupPriceOfAGoodIsSavedThenChanged()
@@ -448,6 +448,9 @@ Public Class InvSaleJobsTests
                              Sub(F)
                                  Dim P = CType(F, Sale.frmdetailgroupGoodFee)
                                  If P.cmdIns.Text = "اضافه" Then P.cmdIns.PerformClick()
+                                 ' a price with no group is refused, not saved under the group shown before
+                                 P.GoodCode.Text = "1002" : P.Fee.Text = "2500"
+                                 Assert.Equal({"کدگروه راوارد کنيد"}, Dialogs.Answering(Sub() P.cmdSave.PerformClick()))
                                  P.Groupcode.Text = "9176" : Members.Invoke(P.Groupcode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                  P.GoodCode.Text = "1002" : Members.Invoke(P.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
                                  Assert.Equal("مهره فولادي", P.GoodName.Text)

@@ -38,7 +38,8 @@ Public Class SaleJobs5Tests
     End Sub
 
     ' Account definition (frmAccDefinition): a detail account picked under its total is renamed through its dialog (the
-    ' update button), then deleted once confirmed, and its emptied total after it; each leaves its grid and the chart.
+    ' update button) and through the add dialog its code is typed into, then deleted once confirmed, and its emptied total
+    ' after it; each leaves its grid and the chart.
     <Fact>
     Public Sub AccountDefinitionRenamesThenDeletesADetailAccountAndItsTotal()
         Ui.Run(Sub()
@@ -68,6 +69,14 @@ Public Class SaleJobs5Tests
                                                                                                                         A.cmdSave.PerformClick()
                                                                                                                     End Sub))
                                  Assert.Equal({"ماليات تكليفي فروش"}, InvSaleJobs4Tests.Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
+                                 ' its code typed on the add dialog loads it, and saving updates it
+                                 Assert.Empty(Dialogs.Answering(Of Sale.frmModAstAcc)(Sub() D._cmdAdd_3.PerformClick(), Sub(A)
+                                                                                                                     A.txtAstAccCode.Text = "118501" : Members.Invoke(A.txtAstAccCode, "OnValidating", New System.ComponentModel.CancelEventArgs)
+                                                                                                                     A.txtAstAccDesc.Text = "ماليات تكليفي خريد"
+                                                                                                                     A.cmdSave.PerformClick()
+                                                                                                                     If A.Visible Then A.Close()
+                                                                                                                 End Sub))
+                                 Assert.Equal({"ماليات تكليفي خريد"}, InvSaleJobs4Tests.Rows("Select AstAccDesc From A_AstAccIdent Where AstAccCode = 118501"))
                                  D.fgAccDetails.Select(1, 0)
                                  Assert.Equal({"آيا مطمئن هستيد؟", "حذف شد"}, AssetJobsTests.Shown(Sub() D._cmdDel_3.PerformClick()))
                                  Assert.Equal(1, D.fgAccDetails.Rows)
@@ -105,15 +114,16 @@ Public Class SaleJobs5Tests
         Assert.Empty(InvSaleJobs4Tests.Rows("Select CompanyCode From CompanyPersonIdent Where CompanyCode = 9852 Union All Select DetailAccCode From A_DetailAccIdent Where DetailAccCode = 9852"))
     End Sub
 
-    ' Personnel of sets (frmPersonelSets): a member picked in the chosen set's list and deleted leaves the set (his record stays).
+    ' Personnel of sets (frmPersonelSets): a member picked in the chosen set's list and deleted leaves the set (his record stays);
+    ' one replaced in his row by another person leaves it too.
     <Fact>
     Public Sub MemberPickedInASetLeavesIt()
         Ui.Run(Sub()
                    TestDb.LoggedIn()
-                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854) Delete From S_CompanySets Where SetID = 985")
+                   SQLLib.ExecuteX("Delete From CompanyPersonels Where PersonID In (9853, 9854, 9855) Delete From S_CompanySets Where SetID = 985")
                End Sub)
         InvSaleJobsTests.CompanySets("985 مجموعه مركز")
-        InvSaleJobsTests.CompanyPersons(Nothing, "9853 رحيمي خريدار", "9854 نادري انباردار")
+        InvSaleJobsTests.CompanyPersons(Nothing, "9853 رحيمي خريدار", "9854 نادري انباردار", "9855 اميني فروشنده")
         Dim InSet = Function(G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic) Enumerable.Range(1, G.Rows - 1).Select(Function(I) G.TextMatrix(I, 1)).Where(Function(X) X <> "").ToArray
         ' both join the set, typed by code into its list
         MainTests.FromRibbon("فروش", "تخصيص پرسنل به مجموعه ها",
@@ -134,8 +144,12 @@ Public Class SaleJobs5Tests
                                  G.Select(Array.IndexOf(InSet(G), "9853") + 1, 1)
                                  Assert.Empty(Dialogs.Answering(Sub() P.cmdDel.PerformClick()))
                                  Assert.Equal({"9854"}, InSet(G))
+                                 BuyConfigJobsTests.Typed(G, 1, 1, "9855")
+                                 G.Select(2, 1)
+                                 P.cmdRetrieve.PerformClick()
+                                 Assert.Equal({"9855"}, InSet(G))
                              End Sub)
-        Assert.Equal({"9853 ", "9854 985"}, InvSaleJobs4Tests.Rows("Select PersonID, SetID From CompanyPersonels Where PersonID In (9853, 9854) Order By PersonID"))
+        Assert.Equal({"9853 ", "9854 ", "9855 985"}, InvSaleJobs4Tests.Rows("Select PersonID, SetID From CompanyPersonels Where PersonID In (9853, 9854, 9855) Order By PersonID"))
     End Sub
 
     ' Sets (frmSetIntroduction): the set picked in the grid is deleted and leaves the list.
