@@ -23,13 +23,13 @@ Namespace RP
 
                 If Len(Trim(_SDocDate)) = 0 Then
                     Dim pContext As String = "تاريخ ابتداراواردكنيد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Exit Sub
                 End If
                 If Len(_EDocDate) = 0 Then
                     Dim pContext As String = "تاريخ انتهاراواردكنيد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Exit Sub
                 End If
@@ -38,7 +38,7 @@ Namespace RP
 
                 If FDate < 0 Then
                     Dim pContext As String = "تاريخ ابتداصحيح نيست"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Exit Sub
                 End If
@@ -47,14 +47,14 @@ Namespace RP
 
                 If TDate < 0 Then
                     Dim pContext As String = "تاريخ انتهاصحيح نيست"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Exit Sub
                 End If
 
                 If FDate > TDate Then
                     Dim pContext As String = "تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Exit Sub
                 End If
@@ -70,25 +70,25 @@ Namespace RP
 
                 If Val(_FromTotal) > Val(_ToTotal) Then
                     Dim pContext As String = "شماره حساب کل ابتدابايدازشماره حساب کل انتها كوچكترباشد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Me.Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
                 ElseIf Val(_FromAsstant) > Val(_ToAsstant) Then
                     Dim pContext As String = "شماره حساب معين ابتدابايدازشماره حساب معين انتها كوچكترباشد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Me.Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
                 ElseIf Val(_FromDetail) > Val(_ToDetail) Then
                     Dim pContext As String = "شماره حساب تفصيل ابتدابايد ازشماره حساب تفصيل انتها كوچكترباشد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Me.Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
                 ElseIf Val(_FromCost) > Val(_ToCost) Then
                     Dim pContext As String = "شماره مرکز ابتدابايد ازشماره مرکز انتها كوچكترباشد"
-                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo
+                    Dim pStyle As MsgBoxStyle = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(pContext, pStyle)
                     Me.Cursor = System.Windows.Forms.Cursors.Default
                     Exit Sub
