@@ -36,25 +36,25 @@ Partial Friend Class frmAccObservView
         If KeyCode = System.Windows.Forms.Keys.Enter Then
 
             If Len(Trim(SDocDate.Text)) = 0 Then
-                JMPUB.Message.Msg("تاريخ ابتداراواردكنيد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("تاريخ ابتداراواردكنيد", MsgBoxStyle.OkOnly)
                 SDocDate.Focus()
                 Exit Sub
             ElseIf Len(EDocDate.Text) = 0 Then
-                JMPUB.Message.Msg("تاريخ انتهاراواردكنيد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("تاريخ انتهاراواردكنيد", MsgBoxStyle.OkOnly)
                 EDocDate.Focus()
                 Exit Sub
             End If
 
             Ds1 = DtoN(SDocDate.Text)
             If Ds1 < 0 Then
-                JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", MsgBoxStyle.OkOnly)
                 SDocDate.Focus()
                 Exit Sub
             End If
 
             De1 = DtoN(EDocDate.Text)
             If De1 < 0 Then
-                JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", MsgBoxStyle.OkOnly)
                 EDocDate.Focus()
                 Exit Sub
             End If
@@ -62,7 +62,7 @@ Partial Friend Class frmAccObservView
             ' This compares the DtoN numbers, so it relies on them ordering the same way as the
             ' dates.
             If Ds1 > De1 Then
-                JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", MsgBoxStyle.OkOnly)
                 EDocDate.Focus()
                 Exit Sub
             End If
@@ -112,22 +112,22 @@ Partial Friend Class frmAccObservView
             ' Val reads only leading digits, so Val("12a") is 12 and text with no leading digit
             ' counts as 0.
             If Val(FromTotal.Text) > Val(ToTotal.Text) Then
-                JMPUB.Message.Msg("شماره حساب کل ابتدابايدازشماره حساب کل انتها كوچكترباشد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("شماره حساب کل ابتدابايدازشماره حساب کل انتها كوچكترباشد", MsgBoxStyle.OkOnly)
                 FromTotal.Focus()
                 Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
             ElseIf Val(FromAsstant.Text) > Val(ToAsstant.Text) Then
-                JMPUB.Message.Msg("شماره حساب معين ابتدابايدازشماره حساب معين انتها كوچكترباشد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("شماره حساب معين ابتدابايدازشماره حساب معين انتها كوچكترباشد", MsgBoxStyle.OkOnly)
                 FromAsstant.Focus()
                 Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
             ElseIf Val(FromDetail.Text) > Val(ToDetail.Text) Then
-                JMPUB.Message.Msg("شماره حساب تفصيل ابتدابايد ازشماره حساب تفصيل انتها كوچكترباشد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("شماره حساب تفصيل ابتدابايد ازشماره حساب تفصيل انتها كوچكترباشد", MsgBoxStyle.OkOnly)
                 FromDetail.Focus()
                 Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
             ElseIf Val(FromCost.Text) > Val(ToCost.Text) Then
-                JMPUB.Message.Msg("شماره مرکز فعالیت ابتدابايد ازشماره مرکز فعالیت انتها كوچكترباشد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                JMPUB.Message.Msg("شماره مرکز فعالیت ابتدابايد ازشماره مرکز فعالیت انتها كوچكترباشد", MsgBoxStyle.OkOnly)
                 FromCost.Focus()
                 Cursor = System.Windows.Forms.Cursors.Default
                 Exit Sub
