@@ -250,9 +250,9 @@ Friend Class frmSearchDocument
         Dim frm As frmMain
         frm = Windows.Forms.Application.OpenForms.Item("frmMain")
         frm.SetsbMain(JMPUB.Pub1.Buyer_Company)
-        ' An empty upper bound becomes 999999. Invalid text is cleared, and the search then widens
-        ' it to 999999999.
-        If Len(Trim(ToDetail.Text)) = 0 Then ToDetail.Text = 999999
+        ' An empty upper bound becomes 999999999, the search's own default. Invalid text is
+        ' cleared, and the search then widens it the same way.
+        If Len(Trim(ToDetail.Text)) = 0 Then ToDetail.Text = 999999999
         If Not JMPUB.Tools.IsNormal(ToDetail.Text) Then
             ToDetail.Text = ""
         Else
