@@ -85,9 +85,9 @@ Partial Friend Class frmDocumentRecodring
 
     Private Sub fgList_Enter(sender As Object, e As System.EventArgs) Handles fgList.Enter
 
-        ' When Detail2Flag is set, columns 3 to 5 are unlocked; otherwise they are locked on every
-        ' entry to the grid.
-        If Detail2Flag = True Then
+        ' Detail2Flag set means the second detail level is closed, so columns 3 to 5 are locked;
+        ' otherwise they are unlocked on every entry to the grid.
+        If Detail2Flag = False Then
             collock(4) = False
             collock(3) = False
             collock(5) = False
