@@ -131,7 +131,11 @@ Public Class RPJobs2Tests
             Assert.True(F.TempDocNo.Enabled)
             Saved("پورسانت", {Tuple.Create(1, 1, "81101"), Tuple.Create(1, 3, "1001"), Tuple.Create(1, 6, "هزينه"), Tuple.Create(1, 7, "3500"),
                               Tuple.Create(2, 1, "32201"), Tuple.Create(2, 3, "1001"), Tuple.Create(2, 6, "پرداخت"), Tuple.Create(2, 8, "3500")})
+            ' A status chosen and then chosen back is stored back.
+            Assert.Empty(Dialogs.Answering(Sub() F.cmbDocStatus.SelectedIndex = 1))
+            Assert.Empty(Dialogs.Answering(Sub() F.cmbDocStatus.SelectedIndex = 0))
         End Sub)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select DocStatus From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & No + 1)))
         Assert.Equal("11102:1001:7000:0 11201:1001:0:7000 81101:1001:3500:0 32201:1001:0:3500", String.Join(" ", SQLLib.SelectX("Select AstAccCode, DetailAccCode2, DebtPrice, CredPrice From A_AccDocItems Where FinancYear = N'1405' And TempDocNo In (" & No & ", " & No + 1 & ") Order By TempDocNo, DebtPrice Desc").Rows.Cast(Of DataRow).
                                                                    Select(Function(R) R(0) & ":" & R(1) & ":" & CDec(R(2)) & ":" & CDec(R(3)))))
     End Sub

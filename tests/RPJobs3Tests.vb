@@ -93,6 +93,9 @@ Public Class RPJobs3Tests
             Assert.Equal(1100000.0, CDbl(F.GV.GetRowCellValue(20, "MarginPer")))
             Assert.Equal({".ثبت انجام شد"}, Yes(Sub() F.CmdSave.PerformClick()))
             Assert.Equal(21, CInt(TestDb.Scalar("Select Count(*) From A_BranchPoorsant Where FinancYear = N'1405' And Month = 3 And InvCode = 9801")))
+            ' With a second branch ticked too, the month's saved sheet is still found and offered.
+            Branches.SetEditValue("9801, 1")
+            Assert.Equal({"برای ماه فوق اطلاعات پورسانت موجود است اطلاعات بازیابی گردد؟ "}, Yes(Sub() F.CmdRet.PerformClick()))
         End Sub)
         SQLLib.ExecuteX("Delete From A_BranchPoorsant Where InvCode = 9801 Delete From Inventory Where InvCode = 9801 Delete From P_Fish Where Pcode = 9801 Delete From R_RPStatus Where ReceiveNo = 9801 Delete From RecPay Where ReceiveNo = 9801")
     End Sub

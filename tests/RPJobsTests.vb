@@ -460,7 +460,7 @@ Public Class RPJobsTests
             Assert.Equal({".ثبت انجام شد"}, Shown(Sub() F.cmdSave.PerformClick()))
             DocNo = CInt(F.TempDocNo.Text)
         End Sub)
-        Dim Found As New List(Of String)
+        Dim Found As New List(Of String), Dates = ""
         Ui.Run(Sub()
                    Dim M As New frmMain
                    Try
@@ -475,6 +475,7 @@ Public Class RPJobsTests
                                                  End Sub)
                                ElseIf TypeOf D Is RP.frmSearchDocument Then
                                    Dim S = CType(D, RP.frmSearchDocument)
+                                   Dates = S.SDocDate.Text & " " & S.EDocDate.Text
                                    S.Article.Text = "قرارداد 9451"
                                    Members.Invoke(S, "Value_KeyDown", S.Value, New KeyEventArgs(Keys.Enter))
                                    Found.Add(S.ArticleDesc.Text)
@@ -497,6 +498,8 @@ Public Class RPJobsTests
                        M.Close()
                    End Try
                End Sub)
+        ' The search keeps the balance's dates.
+        Assert.Equal("/01/01 /12/29", Dates)
         Assert.Equal(2, Found.Count)
         Assert.Equal("بابت قرارداد 9451", Found(0))
         Assert.StartsWith(DocNo & ":11101/", Found(1))
