@@ -234,8 +234,8 @@ namespace ZenriRia.Biz
                             // 2015-03-01 gives XD 2017-03-01.
                             if (detail.XD.Contains("____"))
                                 myXD = myMd.AddYears(2);
-                            else
-                                DateTime.TryParse(detail.XD, out myXD);
+                            else if (DateTime.TryParse(detail.XD, out DateTime parsedXd))
+                                myXD = parsedXd;
 
                             Ilmd _Ilmd = new Ilmd()
                             {
@@ -355,8 +355,8 @@ namespace ZenriRia.Biz
                                 myMd = parsedMd;
                             if (detail.XD.Contains("____"))
                                 myXD = myMd.AddYears(2);
-                            else
-                                DateTime.TryParse(detail.XD, out myXD);
+                            else if (DateTime.TryParse(detail.XD, out DateTime parsedXd))
+                                myXD = parsedXd;
 
                             Ilmd _Ilmd = new Ilmd()
                             {
@@ -500,8 +500,8 @@ namespace ZenriRia.Biz
                             myMd = parsedMd;
                         if (detail.XD.Contains("____"))
                             myXD = myMd.AddYears(2);
-                        else
-                            DateTime.TryParse(detail.XD, out myXD);
+                        else if (DateTime.TryParse(detail.XD, out DateTime parsedXd))
+                            myXD = parsedXd;
 
                         Ilmd _Ilmd = new Ilmd()
                         {
