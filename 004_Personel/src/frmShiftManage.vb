@@ -75,7 +75,7 @@ Friend Class frmShiftManage
         TmpObj.Title = "ذخیره فایل اکسل"
         TmpObj.DefaultExt = "xlsx"
         TmpObj.OverwritePrompt = True
-        TmpObj.InitialDirectory = "%userprofile%\My Documents"
+        TmpObj.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         TmpObj.RestoreDirectory = True
         If TmpObj.ShowDialog() = DialogResult.OK Then
             saveFileName = TmpObj.FileName
@@ -116,7 +116,7 @@ ErrHandler:
             TmpObj.Title = "ذخیره فایل pdf"
             TmpObj.DefaultExt = "pdf"
             TmpObj.OverwritePrompt = True
-            TmpObj.InitialDirectory = "%userprofile%\My Documents"
+            TmpObj.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             TmpObj.RestoreDirectory = True
             If TmpObj.ShowDialog() = DialogResult.OK Then
                 saveFileName = TmpObj.FileName

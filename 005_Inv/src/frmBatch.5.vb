@@ -375,7 +375,7 @@ Partial Friend Class frmBatch
         sfd.OverwritePrompt = True
 
         ' Set the initial location shown in the Save As dialog. 
-        sfd.InitialDirectory = "%userprofile%\My Documents"
+        sfd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
         sfd.RestoreDirectory = True
 

@@ -451,7 +451,7 @@ RollBackTrn:
         saveFileDialog1.Title = "ذخیره فایل اکسل"
         saveFileDialog1.DefaultExt = "xlsx"
         saveFileDialog1.OverwritePrompt = True
-        saveFileDialog1.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDialog1.RestoreDirectory = True
 
 
@@ -489,7 +489,7 @@ ERR_cmd:
             saveFileDialog1.Title = "ذخیره فایل pdf"
             saveFileDialog1.DefaultExt = "pdf"
             saveFileDialog1.OverwritePrompt = True
-            saveFileDialog1.InitialDirectory = "%userprofile%\My Documents"
+            saveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             saveFileDialog1.RestoreDirectory = True
 
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then

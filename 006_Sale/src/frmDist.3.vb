@@ -137,7 +137,7 @@ Partial Friend Class frmDist
         fs.Title = "ذخیره فایل اکسل"
         fs.DefaultExt = "xlsx"
         fs.OverwritePrompt = True
-        fs.InitialDirectory = "%userprofile%\My Documents"
+        fs.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         fs.RestoreDirectory = True
         If fs.ShowDialog() = DialogResult.OK Then
             FName = fs.FileName
@@ -170,7 +170,7 @@ err:
             fs.Title = "ذخیره فایل pdf"
             fs.DefaultExt = "pdf"
             fs.OverwritePrompt = True
-            fs.InitialDirectory = "%userprofile%\My Documents"
+            fs.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             fs.RestoreDirectory = True
             If fs.ShowDialog() = DialogResult.OK Then
                 FName = fs.FileName

@@ -81,7 +81,7 @@ Partial Public Class frmFactCreditDays
         dlg.Title = "ذخیره فایل اکسل"
         dlg.DefaultExt = "xlsx"
         dlg.OverwritePrompt = True
-        dlg.InitialDirectory = "%userprofile%\My Documents"
+        dlg.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         ' This puts the process's current directory back after the dialog closes.
         dlg.RestoreDirectory = True
 
@@ -239,7 +239,7 @@ End Sub
             dlg.Title = "ذخیره فایل pdf"
             dlg.DefaultExt = "pdf"
             dlg.OverwritePrompt = True
-            dlg.InitialDirectory = "%userprofile%\My Documents"
+            dlg.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             dlg.RestoreDirectory = True
 
             ' Display the file dialog

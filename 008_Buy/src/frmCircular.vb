@@ -684,7 +684,7 @@ ErrHand:
         ob.Title = "ذخیره فایل اکسل"
         ob.DefaultExt = "xlsx"
         ob.OverwritePrompt = True
-        ob.InitialDirectory = "%userprofile%\My Documents"
+        ob.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         ob.RestoreDirectory = True
         If ob.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             PathStr = ob.FileName

@@ -609,7 +609,7 @@ mError:
         saveFileDialog.Title = "ذخیره فایل اکسل"
         saveFileDialog.DefaultExt = "xlsx"
         saveFileDialog.OverwritePrompt = True
-        saveFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDialog.RestoreDirectory = True
 
         If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then

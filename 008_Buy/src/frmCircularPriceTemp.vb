@@ -768,7 +768,7 @@ MyRollbackHandler:
 
         excelSaveFileDialog.DefaultExt = "xlsx"
         excelSaveFileDialog.OverwritePrompt = True
-        excelSaveFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        excelSaveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         excelSaveFileDialog.RestoreDirectory = True
         If excelSaveFileDialog.ShowDialog() = DialogResult.OK Then
             excelLocation = excelSaveFileDialog.FileName

@@ -604,7 +604,7 @@ CmdDocDel_Err:
         ExportFileDialog.Title = "ذخیره فایل اکسل"
         ExportFileDialog.DefaultExt = "xls"
         ExportFileDialog.OverwritePrompt = True
-        ExportFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        ExportFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         ExportFileDialog.RestoreDirectory = True
         If ExportFileDialog.ShowDialog() = DialogResult.OK Then
             FileName = ExportFileDialog.FileName

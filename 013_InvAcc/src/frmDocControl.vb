@@ -915,7 +915,7 @@ ErrHandler:
         dlgSave.Title = "ذخیره فایل اکسل"
         dlgSave.DefaultExt = "xlsx"
         dlgSave.OverwritePrompt = True
-        dlgSave.InitialDirectory = "%userprofile%\My Documents"
+        dlgSave.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         dlgSave.RestoreDirectory = True
         If dlgSave.ShowDialog() = DialogResult.OK Then
             FileToOpen = dlgSave.FileName

@@ -424,7 +424,7 @@ ErrLbl:
         sfd.Title = "ذخیره فایل اکسل"
         sfd.DefaultExt = "xlsx"
         sfd.OverwritePrompt = True
-        sfd.InitialDirectory = "%userprofile%\My Documents"
+        sfd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         sfd.RestoreDirectory = True    ' restore the current directory
         If sfd.ShowDialog = DialogResult.OK Then
             fileName = sfd.FileName

@@ -286,7 +286,7 @@ Err_:
         sfd.Title = "ذخیره فایل اکسل"
         sfd.DefaultExt = "xlsx"
         sfd.OverwritePrompt = True
-        sfd.InitialDirectory = "%userprofile%\My Documents"
+        sfd.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         sfd.RestoreDirectory = True
 
         If sfd.ShowDialog = Windows.Forms.DialogResult.OK Then

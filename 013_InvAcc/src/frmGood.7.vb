@@ -21,7 +21,7 @@ Partial Friend Class frmGood
             .Title = "ذخیره فایل اکسل"
             .DefaultExt = "xlsx"
             .OverwritePrompt = True
-            .InitialDirectory = "%userprofile%\My Documents"
+            .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             .RestoreDirectory = True
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 FileName = .FileName

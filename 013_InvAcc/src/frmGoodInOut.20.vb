@@ -166,7 +166,7 @@ Partial Public Class frmGoodInOut
         sfdFileDialog.Title = "Microsoft Excel 2007 Document"
         sfdFileDialog.DefaultExt = "XLSX"
         sfdFileDialog.OverwritePrompt = True
-        sfdFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        sfdFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         sfdFileDialog.RestoreDirectory = True
         Dim filename As String
         If sfdFileDialog.ShowDialog = DialogResult.OK Then

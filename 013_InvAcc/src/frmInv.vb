@@ -699,7 +699,7 @@ QuitSub:
         SaveFileDialog1.Title = "ذخیره فایل اکسل"
         SaveFileDialog1.DefaultExt = "xlsx"
         SaveFileDialog1.OverwritePrompt = True
-        SaveFileDialog1.InitialDirectory = "%userprofile%\My Documents"
+        SaveFileDialog1.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 

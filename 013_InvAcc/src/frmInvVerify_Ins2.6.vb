@@ -213,7 +213,7 @@ Partial Class frmInvVerify_Ins2
             .Title = "ذخیره فایل اکسل"
             .DefaultExt = "xlsx"
             .OverwritePrompt = True
-            .InitialDirectory = ("%userprofile%\My Documents")
+            .InitialDirectory = (Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments))
             .RestoreDirectory = True
         End With
         If dlg.ShowDialog() = DialogResult.OK Then

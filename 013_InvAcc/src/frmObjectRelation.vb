@@ -713,7 +713,7 @@ errHand:
         oSaveFileDialog.Title = "ذخیره فایل اکسل"
         oSaveFileDialog.DefaultExt = "xls"
         oSaveFileDialog.OverwritePrompt = True
-        oSaveFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        oSaveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         oSaveFileDialog.RestoreDirectory = True
         If oSaveFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             SaveTitle = oSaveFileDialog.FileName

@@ -112,7 +112,7 @@ SQLErr:
         so.Title = "ذخیره فایل XML"
         so.DefaultExt = "XML"
         so.OverwritePrompt = True
-        so.InitialDirectory = "%userprofile%\My Documents"
+        so.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         so.RestoreDirectory = True
         If (so.ShowDialog() = DialogResult.OK) Then
             sfile = so.FileName
@@ -144,7 +144,7 @@ SQLErr:
         so.Title = "ذخیره فایل اکسل"
         so.DefaultExt = "xlsx"
         so.OverwritePrompt = True
-        so.InitialDirectory = "%userprofile%\My Documents"
+        so.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         so.RestoreDirectory = True
         If (so.ShowDialog() = DialogResult.OK) Then
             sfile = so.FileName

@@ -142,7 +142,7 @@ ErrorHandler:
         theDialog.Title = "ذخیره فایل اکسل"
         theDialog.DefaultExt = "xls"
         theDialog.OverwritePrompt = True
-        theDialog.InitialDirectory = "%userprofile%\My Documents"
+        theDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         theDialog.RestoreDirectory = True
         If theDialog.ShowDialog() = DialogResult.OK Then
             xfile = theDialog.FileName

@@ -194,7 +194,7 @@ CmdSAveErr:
         saveFileDialog.Title = "ذخیره فایل اکسل"
         saveFileDialog.DefaultExt = "xlsx"
         saveFileDialog.OverwritePrompt = True
-        saveFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDialog.RestoreDirectory = True
         If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             fileName = saveFileDialog.FileName
@@ -231,7 +231,7 @@ CmdSaveErr:
         saveFileDialog.Title = "ذخیره فایل ورد"
         saveFileDialog.DefaultExt = "Docx"
         saveFileDialog.OverwritePrompt = True
-        saveFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDialog.RestoreDirectory = True
         If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             fileName = saveFileDialog.FileName

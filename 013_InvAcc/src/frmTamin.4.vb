@@ -150,7 +150,7 @@ Partial Public Class frmTamin
         SFD.Title = "ذخیره فایل اکسل"
         SFD.DefaultExt = "xlsx"
         SFD.OverwritePrompt = True
-        SFD.InitialDirectory = "%userprofile%\My Documents"
+        SFD.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         SFD.RestoreDirectory = True
         If SFD.ShowDialog() = DialogResult.OK Then
 

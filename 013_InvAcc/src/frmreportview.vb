@@ -177,7 +177,7 @@ HNDL:
         dlg.Title = title
         dlg.DefaultExt = exportFormat
         dlg.OverwritePrompt = True
-        dlg.InitialDirectory = "%userprofile%\My Documents"
+        dlg.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         dlg.RestoreDirectory = True
 
 
@@ -312,7 +312,7 @@ HNDL:
         dlg.Title = title
         dlg.DefaultExt = SaveFormat
         dlg.OverwritePrompt = True
-        dlg.InitialDirectory = "%userprofile%\My Documents"
+        dlg.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         dlg.RestoreDirectory = True
         If dlg.ShowDialog() = DialogResult.OK Then
             FileName = dlg.FileName
@@ -340,7 +340,7 @@ HNDL:
         dlg.Filter = filter
         dlg.Title = title
         dlg.DefaultExt = LoadFormat
-        dlg.InitialDirectory = "%userprofile%\My Documents"
+        dlg.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         dlg.RestoreDirectory = True
 
 

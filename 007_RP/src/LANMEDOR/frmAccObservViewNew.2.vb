@@ -470,7 +470,7 @@ Partial Friend Class frmAccObservViewNew
         fileXX.Title = title
         fileXX.DefaultExt = SaveFormat
         fileXX.OverwritePrompt = True
-        fileXX.InitialDirectory = "%userprofile%\My Documents"
+        fileXX.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         fileXX.RestoreDirectory = True
         If fileXX.ShowDialog = DialogResult.OK Then
             FName = fileXX.FileName

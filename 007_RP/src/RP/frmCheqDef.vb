@@ -619,7 +619,7 @@ herr:
         SF.Title = "ذخیره فایل اکسل"
         SF.DefaultExt = "xlsx"
         SF.OverwritePrompt = True
-        SF.InitialDirectory = "%userprofile%\My Documents"
+        SF.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         SF.RestoreDirectory = True
         If SF.ShowDialog = Windows.Forms.DialogResult.OK Then
 

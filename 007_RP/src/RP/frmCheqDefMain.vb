@@ -662,7 +662,7 @@ NxRow:
         Dig.Title = "ذخیره فایل اکسل"
         Dig.DefaultExt = "xlsx"
         Dig.OverwritePrompt = True
-        Dig.InitialDirectory = "%userprofile%\My Documents"
+        Dig.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         Dig.RestoreDirectory = True
         If Dig.ShowDialog() = DialogResult.OK Then
             SaveFileName = Dig.FileName

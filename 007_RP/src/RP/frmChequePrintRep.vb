@@ -131,7 +131,7 @@ Partial Public Class frmChequePrintRep
         saveFileDialog.Title = "ذخیره فایل اکسل"
         saveFileDialog.DefaultExt = "xlsx"
         saveFileDialog.OverwritePrompt = True
-        saveFileDialog.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDialog.RestoreDirectory = True
 
         If saveFileDialog.ShowDialog() = DialogResult.OK Then

@@ -256,7 +256,7 @@ Err1:
         sf.Title = "ذخیره فایل اکسل"
         sf.DefaultExt = "xlsx"
         sf.OverwritePrompt = True
-        sf.InitialDirectory = "%userprofile%\My Documents"
+        sf.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         sf.RestoreDirectory = True
         If sf.ShowDialog = DialogResult.OK Then
             path = sf.FileName

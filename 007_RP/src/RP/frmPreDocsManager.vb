@@ -155,7 +155,7 @@ L0:
         saveFileDiag.Title = "ذخیره فایل اکسل"
         saveFileDiag.DefaultExt = "xlsx"
         saveFileDiag.OverwritePrompt = True
-        saveFileDiag.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDiag.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDiag.RestoreDirectory = True
         If saveFileDiag.ShowDialog() = DialogResult.OK Then
             FileName = saveFileDiag.FileName
@@ -185,7 +185,7 @@ L0:
         saveFileDiag.Title = "ذخیره فایل XML"
         saveFileDiag.DefaultExt = "XML"
         saveFileDiag.OverwritePrompt = True
-        saveFileDiag.InitialDirectory = "%userprofile%\My Documents"
+        saveFileDiag.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         saveFileDiag.RestoreDirectory = True
         If saveFileDiag.ShowDialog() = DialogResult.OK Then
             FileName = saveFileDiag.FileName

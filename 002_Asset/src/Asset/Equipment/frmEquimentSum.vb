@@ -74,7 +74,7 @@ Public Class frmEquimentSum
         save.Title = "ذخیره فایل اکسل"
         save.DefaultExt = "xls"
         save.OverwritePrompt = True
-        save.InitialDirectory = "%userprofile%\My Documents"
+        save.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         save.RestoreDirectory = True
         Dim address As String = ""
         If (save.ShowDialog = Windows.Forms.DialogResult.OK) Then
