@@ -152,7 +152,7 @@ Friend Class frmPersonelSets
         If Not IsNumeric(Str1) And eventArgs.NewRange.r1 <> eventArgs.OldRange.r1 And eventArgs.OldRange.r1 <> vsfSetsPersonels.Rows - 1 Then
             MsgBox("كد رابط بايد يك مقدار عددي باشد")
             If IsChanged And IsNumeric(PrsID) Then
-                JMPUB.SQLLib.ExecuteX("Update CompanyPersonels Set SetID = Null where PersonID = " & PrsID, False, 200, False, True, 0, Nothing)
+                LeaveSet(PrsID)
             End If
             vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 1) = ""
             vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 2) = ""
@@ -169,7 +169,7 @@ Friend Class frmPersonelSets
             Str3 = vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 3)
             Str4 = vsfSetsPersonels.TextMatrix(eventArgs.OldRange.r1, 4)
             If IsNumeric(PrsID) And PrsID <> Str1 Then
-                JMPUB.SQLLib.ExecuteX("Update CompanyPersonels Set SetID = Null where PersonID = " & PrsID, False, 200, False, True, 0, Nothing)
+                LeaveSet(PrsID)
             End If
             Str5 = "UpDate CompanyPersonels set SetID = " & Me.dbcSets.SelectedValue
             Str5 = Str5 & " where PersonId = " & Str1
@@ -187,6 +187,15 @@ Friend Class frmPersonelSets
         ' Leaving the grid is treated as a move to cell 0,0, so an edit still pending on the
         ' current row is checked and saved.
         vsfSetsPersonels_AfterRowColChange(vsfSetsPersonels, New C1.Win.C1FlexGrid.RangeEventArgs(vsfSetsPersonels.GetCellRange(vsfSetsPersonels.Row, vsfSetsPersonels.Col), vsfSetsPersonels.GetCellRange(0, 0)))
+    End Sub
+
+    ''' <summary>
+    ''' Takes the person out of his set.
+    ''' </summary>
+    Private Sub LeaveSet(ByVal PersonID As String)
+        Dim Cmd As New SqlClient.SqlCommand("Update CompanyPersonels Set SetID = Null where PersonID = @PersonID", Pub1.MyCn)
+        Cmd.Parameters.AddWithValue("@PersonID", Val(PersonID))
+        Cmd.ExecuteNonQuery()
     End Sub
 
     Private Sub vsfSetsPersonels_StartEdit(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.RowColEventArgs) Handles vsfSetsPersonels.StartEdit
