@@ -1,6 +1,16 @@
 Imports JMPUB
 
 Public Class frmImportfdo
+    ''' <summary>
+    ''' Puts the screen back as it was before the import: cursor, wait label, button and progress bar.
+    ''' </summary>
+    Private Sub ScreenRestored()
+        Me.Cursor = Cursors.Default
+        Label3.Visible = False
+        cmdImport.Enabled = True
+        ProgressBar1.Visible = False
+    End Sub
+
     Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
         If OpenFileDialogFDO.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Label2.Text = OpenFileDialogFDO.FileName
@@ -21,10 +31,7 @@ Public Class frmImportfdo
         Catch ex As Exception
             MyC.Close()
             MsgBox("فایل انتخاب شده صحیح نمی باشد")
-            Me.Cursor = Cursors.Default
-            Label3.Visible = False
-            cmdImport.Enabled = True
-            ProgressBar1.Visible = False
+            ScreenRestored()
             Exit Sub
         End Try
         MyC.Close()
@@ -32,10 +39,7 @@ Public Class frmImportfdo
         ' stored price list is touched.
         If MyDataTable.Columns.Count <> 6 Then
             MsgBox("فایل انتخاب شده صحیح نمی باشد")
-            Me.Cursor = Cursors.Default
-            Label3.Visible = False
-            cmdImport.Enabled = True
-            ProgressBar1.Visible = False
+            ScreenRestored()
             Exit Sub
         End If
         Dim DR As DataRow
@@ -50,10 +54,7 @@ Public Class frmImportfdo
             Tr.Rollback()
             MyC.Close()
             MsgBox("خطا در بازخوانی اطلاعات")
-            Me.Cursor = Cursors.Default
-            Label3.Visible = False
-            cmdImport.Enabled = True
-            ProgressBar1.Visible = False
+            ScreenRestored()
             Exit Sub
         End If
 
@@ -82,10 +83,7 @@ Public Class frmImportfdo
                     Tr.Rollback()
                     MyC.Close()
                     MsgBox("خطا در بازخوانی اطلاعات")
-                    Me.Cursor = Cursors.Default
-                    Label3.Visible = False
-                    cmdImport.Enabled = True
-                    ProgressBar1.Visible = False
+                    ScreenRestored()
                     Exit Sub
                 End If
             End If
@@ -93,10 +91,7 @@ Public Class frmImportfdo
             i += 1
         Next
         Tr.Commit()
-        Me.Cursor = Cursors.Default
-        Label3.Visible = False
-        cmdImport.Enabled = True
-        ProgressBar1.Visible = False
+        ScreenRestored()
         MyC.Close()
         MsgBox("انتقال با موفقیت انجام شد")
     End Sub
