@@ -53,7 +53,9 @@ Partial Friend Class frmCalcporsant
                 View1.Columns(6).OptionsColumn.AllowEdit = False
                 View1.OptionsBehavior.Editable = True
                 View1.OptionsView.ShowGroupPanel = False
+                Dim oldPopup As PopupContainerControl = ConGridEdit.PopupControl
                 ConGridEdit.PopupControl = Nothing
+                If oldPopup IsNot Nothing Then oldPopup.Dispose()
                 Dim doclist As New PopupContainerControl
                 ConGridEdit.SuppressMouseEventOnOuterMouseClick = True
                 ConGridEdit.PopupWidthMode = PopupWidthMode.UseEditorWidth
@@ -69,7 +71,7 @@ Partial Friend Class frmCalcporsant
             End If
             '--------------------------------- Code For Docs
         ElseIf e.Column.FieldName = "Price" AndAlso CBool(View.GetFocusedRowCellValue("Chk")) AndAlso (GridViewContains.GetFocusedRowCellValue("AstAccCode") > 0) Then
-            Dim sql As String = $"SELECT cast(0 as bit) As Chk,AI.AstAccCode,AI.FinancYear,A.StrDocDate,AI.TempDocNo,AI.ArticleDesc,Abs(sum(AI.DebtPrice-AI.CredPrice)) AS Price from A_AccDocItems AI inner join A_AccDocuments A ON AI.FinancYear = A.FinancYear AND AI.TempDocNo = A.TempDocNo Inner Join Inventory I On I.DetailCode =AI.DetailAccCode2 WHERE AI.FinancYear='{Me.txtFinancYear.Text.Replace("'", "''")}' and A.DocDate BETWEEN {DateConvert.DtoN(Me.TxtFDateDocs.Text)} AND {DateConvert.DtoN(Me.TxtTDateDocs.Text)} AND AI.AstAccCode ={GridViewContains.GetFocusedRowCellValue("AstAccCode")} And InvCode In ({ChkComboInv.EditValue}) GROUP BY AI.FinancYear,AI.TempDocNo,AI.ArticleDesc,AI.AstAccCode,A.StrDocDate ORDER BY  AI.ArticleDesc,sum(AI.DebtPrice-AI.CredPrice)  "
+            Dim sql As String = $"SELECT cast(0 as bit) As Chk,AI.AstAccCode,AI.FinancYear,A.StrDocDate,AI.TempDocNo,AI.ArticleDesc,Abs(sum(AI.DebtPrice-AI.CredPrice)) AS Price from A_AccDocItems AI inner join A_AccDocuments A ON AI.FinancYear = A.FinancYear AND AI.TempDocNo = A.TempDocNo Inner Join Inventory I On I.DetailCode =AI.DetailAccCode2 WHERE AI.FinancYear='{Me.txtFinancYear.Text.Replace("'", "''")}' and A.DocDate BETWEEN {DateConvert.DtoN(Me.TxtFDateDocs.Text)} AND {DateConvert.DtoN(Me.TxtTDateDocs.Text)} AND AI.AstAccCode ={GridViewContains.GetFocusedRowCellValue("AstAccCode")} And InvCode In ({If(String.IsNullOrWhiteSpace(Convert.ToString(ChkComboInv.EditValue)), "NULL", Convert.ToString(ChkComboInv.EditValue))}) GROUP BY AI.FinancYear,AI.TempDocNo,AI.ArticleDesc,AI.AstAccCode,A.StrDocDate ORDER BY  AI.ArticleDesc,sum(AI.DebtPrice-AI.CredPrice)  "
             Dim Dt As DataTable = SQLLib.SelectX(sql, Nothing, "", True, 0, 200, False, False, 3600)
             If Dt.Rows.Count > 0 Then
                 Dim Grid As New GridControl
@@ -105,7 +107,9 @@ Partial Friend Class frmCalcporsant
                 View1.Columns(6).OptionsColumn.AllowEdit = False
                 View1.OptionsBehavior.Editable = True
                 View1.OptionsView.ShowGroupPanel = False
+                Dim oldPopup As PopupContainerControl = ConGridEdit.PopupControl
                 ConGridEdit.PopupControl = Nothing
+                If oldPopup IsNot Nothing Then oldPopup.Dispose()
                 Dim doclist As New PopupContainerControl
                 ConGridEdit.SuppressMouseEventOnOuterMouseClick = True
                 ConGridEdit.PopupWidthMode = PopupWidthMode.UseEditorWidth
@@ -167,7 +171,9 @@ Partial Friend Class frmCalcporsant
                 View1.Columns(5).OptionsColumn.AllowEdit = False
                 View1.OptionsBehavior.Editable = True
                 View1.OptionsView.ShowGroupPanel = False
+                Dim oldPopup As PopupContainerControl = ConGridEdit.PopupControl
                 ConGridEdit.PopupControl = Nothing
+                If oldPopup IsNot Nothing Then oldPopup.Dispose()
                 Dim doclist As New PopupContainerControl
                 ConGridEdit.SuppressMouseEventOnOuterMouseClick = True
                 ConGridEdit.PopupWidthMode = PopupWidthMode.UseEditorWidth
