@@ -168,6 +168,12 @@ Partial Friend Class frmCalcporsant
                         Sqlstr = String.Format("dbo.A_spDeleteDoc @FinancYear = '{0}'  , @TempDocNo = {1}", txtFinancYear.Text.Replace("'", "''"), docNo.ToString(System.Globalization.CultureInfo.InvariantCulture))
                         t = SQLLib.ExecuteX(Sqlstr, False, 200, False, False, aa + 1, Tran)
                         If t < -1 Then GoTo ContinueRollBack
+                    Else
+                        Cursor = Cursors.Default
+                        MGrid.Enabled = True
+                        GroupBox1.Enabled = True
+                        Tran.Rollback()
+                        Exit Sub
                     End If
                 End If
             End If
@@ -177,7 +183,7 @@ Partial Friend Class frmCalcporsant
             t = SQLLib.ExecuteX(Sqlstr, False, 200, False, False, aa + 1, Tran)
             If t < -1 Then GoTo Continue_aa
             For i = 0 To GV.RowCount - 1
-                Sqlstr = String.Format("INSERT INTO dbo.A_BranchPoorsant (FinancYear,Month, InvCode, Row, [Desc], PriceSale_S, PriceSale_B, Margin, MarginPer, Cheqs, PCodes, Costs, Facts,Docs,DetailCode) " & _
+                Sqlstr = String.Format(System.Globalization.CultureInfo.InvariantCulture, "INSERT INTO dbo.A_BranchPoorsant (FinancYear,Month, InvCode, Row, [Desc], PriceSale_S, PriceSale_B, Margin, MarginPer, Cheqs, PCodes, Costs, Facts,Docs,DetailCode) " & _
                                        " VALUES ('{0}', {1}, {2}, {3} , '{4}', {5}, {6}, {7}, {8}, '{9}', '{10}', '{11}', '{12}','{13}',{14}) ", {txtFinancYear.Text.Replace("'", "''"), FMonth.SelectedIndex + 1.ToString, ChkComboInv.EditValue, (i + 1).ToString, GV.GetRowCellDisplayText(i, "Desc").Replace("'", "''"), Val(NullCheck(GV.GetRowCellValue(i, "PriceSale_S"), 0)), Val(NullCheck(GV.GetRowCellValue(i, "PriceSale_B"), 0)), Val(NullCheck(GV.GetRowCellValue(i, "Margin"), 0)), Val(NullCheck(GV.GetRowCellValue(i, "MarginPer"), 0)), GV.GetRowCellDisplayText(i, "Cheqs").Replace("'", "''"), GV.GetRowCellDisplayText(i, "PCodes").Replace("'", "''"), GV.GetRowCellDisplayText(i, "Costs").Replace("'", "''"), GV.GetRowCellDisplayText(i, "Facts").Replace("'", "''"), GV.GetRowCellDisplayText(i, "Docs").Replace("'", "''"), CmbDetailCode.SelectedValue})
 
                 t = SQLLib.ExecuteX(Sqlstr, False, 200, False, False, aa + 1, Tran)
