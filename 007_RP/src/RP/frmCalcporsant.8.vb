@@ -23,7 +23,7 @@ Partial Friend Class frmCalcporsant
                 MGv += JMPUB.Tools.NullCheck(GV.GetRowCellValue(iRow, "Margin"), 0)
             ElseIf iRow < 7 Then
                 MGVB += JMPUB.Tools.NullCheck(GV.GetRowCellValue(iRow, "Margin"), 0)
-            ElseIf iRow > 7 And iRow < 18 Then
+            ElseIf iRow > 7 And iRow < 17 Then
                 MGP += JMPUB.Tools.NullCheck(GV.GetRowCellValue(iRow, "Margin"), 0)
             ElseIf iRow = 17 Then
                 MGPP += JMPUB.Tools.NullCheck(GV.GetRowCellValue(iRow, "Margin"), 0)
@@ -220,9 +220,9 @@ Jump1:
 
     Private Sub FMonth_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FMonth.SelectedIndexChanged
         Dim FDateOpenFact, TDateOpenFact As String
-        FDateOpenFact = txtFinancYear.Text & IIf(FMonth.SelectedIndex + 1 < 10, "0", "") & FMonth.SelectedIndex + 1 & _
+        FDateOpenFact = txtFinancYear.Text & "/" & IIf(FMonth.SelectedIndex + 1 < 10, "0", "") & FMonth.SelectedIndex + 1 & _
                         "/01"
-        TDateOpenFact = txtFinancYear.Text & IIf(FMonth.SelectedIndex + 1 < 10, "0", "") & FMonth.SelectedIndex + 1 & _
+        TDateOpenFact = txtFinancYear.Text & "/" & IIf(FMonth.SelectedIndex + 1 < 10, "0", "") & FMonth.SelectedIndex + 1 & _
         "/" & IIf(FMonth.SelectedIndex + 1 < 7, "31", IIf(FMonth.SelectedIndex + 1 < 12, "30", "29"))
 
 
