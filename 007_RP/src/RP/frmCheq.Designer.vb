@@ -468,7 +468,7 @@ Partial Class frmCheq
 		Me.Name = "frmCheq"
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.ShowInTaskbar = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
 		Me.Text = " مشخصات برگ دريافت"
 		Me.Frame3.ResumeLayout(False)
 		Me.Frame3.PerformLayout()
