@@ -8,6 +8,9 @@ Public Class frmCheqSetting
     ''' </summary>
     Friend Connection = New SQLiteConnection("data source = data ; version = 3 ;")
 
+    Private sampleStringFont As Font
+    Private sampleNumberFont As Font
+
     Private Sub BTN_Save_Click(sender As Object, e As EventArgs)
         If Connection IsNot Nothing And Connection.State <> ConnectionState.Open Then Connection.Open()
         ' With no WHERE clause every row of setting_tb gets these values.
@@ -78,6 +81,7 @@ Public Class frmCheqSetting
     ''' leaves the font unchanged.
     ''' </summary>
     Private Sub FontStyleMAnager()
+        Dim oldFont As Font = LBL_SampleString.Font
         Select Case CMB_Font.SelectedIndex
 
             Case 0
@@ -100,6 +104,10 @@ Public Class frmCheqSetting
                 LBL_SampleString.Font = New Font("Tahoma", Integer.Parse(CMB_Size.Text), If(CH_Bold.Checked, FontStyle.Bold, FontStyle.Regular))
                 Exit Select
         End Select
+        If LBL_SampleString.Font IsNot oldFont Then
+            If sampleStringFont IsNot Nothing Then sampleStringFont.Dispose()
+            sampleStringFont = LBL_SampleString.Font
+        End If
     End Sub
 
     ''' <summary>
@@ -118,6 +126,7 @@ Public Class frmCheqSetting
     End Sub
 
     Private Sub NumberFontStyleMAnager()
+        Dim oldFont As Font = LBL_SampleNumber.Font
         Select Case CMB_FontNumber.SelectedIndex
 
             Case 0
@@ -140,6 +149,10 @@ Public Class frmCheqSetting
                 LBL_SampleNumber.Font = New Font("Tahoma", Integer.Parse(CMB_SizeNumber.Text), If(CH_BoldNumber.Checked, FontStyle.Bold, FontStyle.Regular))
                 Exit Select
         End Select
+        If LBL_SampleNumber.Font IsNot oldFont Then
+            If sampleNumberFont IsNot Nothing Then sampleNumberFont.Dispose()
+            sampleNumberFont = LBL_SampleNumber.Font
+        End If
     End Sub
 
     Private Sub SettingForm_Load(ByVal sender As Object, ByVal e As EventArgs)
