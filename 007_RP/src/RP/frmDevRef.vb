@@ -117,6 +117,7 @@ Public Class frmDevRef
             item2.SummaryType = DevExpress.Data.SummaryItemType.Sum
             item2.DisplayFormat = "{0:c}"
             item2.ShowInGroupColumnFooter = GV.Columns("VosolPrice")
+            If GV.GroupSummary.Count = 1 Then GV.GroupSummary.Add(item2)
             GV.OptionsView.ShowFooter = True
         Else
             Dim lM = MsgBox("اطلاعات موجود نیست !!", MsgBoxStyle.OkOnly)
