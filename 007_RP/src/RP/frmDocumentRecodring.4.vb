@@ -45,10 +45,10 @@ Partial Friend Class frmDocumentRecodring
             index = 1
         End If
 
-        ' A drop that would run past the last row grows the grid instead of inserting rows. With
-        ' 10 rows and 3 rows dropped at row 8, 8 + 3 > 9, so Rows becomes 11 and rows 8 to 10
+        ' A drop past the last row grows the grid instead of inserting rows. With 10 rows and 3
+        ' rows dropped at row 10, Rows becomes 13 and rows 10 to 12
         ' receive the clip.
-        If index + NumDrag > flxGrd.Rows - 1 Then
+        If index > flxGrd.Rows - 1 Then
             flxGrd.Rows = index + NumDrag
             flxGrd.Select(index, 1, index + NumDrag - 1, flxGrd.Cols - 1, False)
             flxGrd.Clip = CType(e.Data.GetData(GetType(String)), String)
@@ -298,13 +298,13 @@ pass:
 
             ' Any line with DetailAccCode3 shows columns 4 and 5; otherwise lines with
             ' DetailAccCode show column 4 only; with neither, both are hidden.
-            RSDetailAccCode3 = New DataView(UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " And DetailAccCode3 > 0"))
+            RSDetailAccCode3 = New DataView(UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & TempDocNo.Text & " And DetailAccCode3 > 0"))
             If RSDetailAccCode3.Count <> 0 Then
                 fgList.ColumnCollection(4).Visible = True
                 fgList.ColumnCollection(5).Visible = True
 
             Else
-                RSDetailAccCode = New DataView(UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " And DetailAccCode > 0"))
+                RSDetailAccCode = New DataView(UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & TempDocNo.Text & " And DetailAccCode > 0"))
                 If RSDetailAccCode.Count <> 0 Then
                     fgList.ColumnCollection(4).Visible = True
                     fgList.ColumnCollection(5).Visible = False
@@ -403,13 +403,13 @@ pass:
 
         If Trim(TempDocNo.Text) <> "جديد" And Trim(TempDocNo.Text) <> "" Then
 
-            RSDetailAccCode3 = New DataView(UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " And DetailAccCode3 > 0"))
+            RSDetailAccCode3 = New DataView(UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & TempDocNo.Text & " And DetailAccCode3 > 0"))
             If RSDetailAccCode3.Count <> 0 Then
                 fgList.ColumnCollection(4).Visible = True
                 fgList.ColumnCollection(5).Visible = True
 
             Else
-                RSDetailAccCode = New DataView(UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " And DetailAccCode > 0"))
+                RSDetailAccCode = New DataView(UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & TempDocNo.Text & " And DetailAccCode > 0"))
                 If RSDetailAccCode.Count <> 0 Then
                     fgList.ColumnCollection(4).Visible = True
                     fgList.ColumnCollection(5).Visible = False
