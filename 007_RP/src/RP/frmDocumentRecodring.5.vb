@@ -306,6 +306,7 @@ Partial Friend Class frmDocumentRecodring
         Dim FeildName As String
         Dim Strsql As String
         Dim RSId As DataView
+        Dim HeaderRows As Long
         Err.Clear()
         On Error GoTo Err_Handler
         ' Every statement in save runs on the caller's Trans.
@@ -348,10 +349,12 @@ Partial Friend Class frmDocumentRecodring
                     FeildName &= " WHERE FinancYear = '" & NumericText(FinancYear.Text) & "' AND TempDocNo = " & NumericText(TempDocNo.Text) & ""
 
                 End If
-                If ExecuteX(FeildName, , , False, , , Trans) <= 0 Then GoTo Err_Handler
                 ' From here on, errors do not jump to Err_Handler. They stay in Err.Number, and
                 ' the check below reads them.
                 On Error Resume Next
+                HeaderRows = 0
+                HeaderRows = ExecuteX(FeildName, , , False, , , Trans)
+                If Err.Number = 0 And HeaderRows <= 0 Then GoTo Err_Handler
             End With
 
             ' A zero Err.Number means the header row was written. Only then is the A_AccAutoDocId
@@ -364,7 +367,8 @@ Partial Friend Class frmDocumentRecodring
                 If ExecuteX(FeildName, , , False, , 1, Trans) <= 0 Then GoTo Err_Handler
                 Strsql = "SELECT idAutoDoc" _
                & " FROM    A_AccAutoDocId" _
-               & " WHERE  FinancYear = '" & NumericText(FinancYear.Text) & "' AND TempDocNo = " & NumericText(TempDocNo.Text) & ""
+               & " WHERE  FinancYear = '" & NumericText(FinancYear.Text) & "' AND TempDocNo = " & NumericText(TempDocNo.Text) & "" _
+               & " ORDER BY idAutoDoc DESC"
                 RSId = New DataView(SelectX(Strsql, Trans, "", True, 0, 200, False, False, 3600))
                 ' If no idAutoDoc row matches, zero is used, and every item row is keyed with that
                 ' zero.
