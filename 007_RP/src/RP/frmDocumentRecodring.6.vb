@@ -75,6 +75,8 @@ Partial Friend Class frmDocumentRecodring
             msgstr = "ركورد انتخاب شده مربوط به سال جاري نمي باشد."
             MsgStyle = MsgBoxStyle.OkOnly
             Message.Msg(msgstr, MsgStyle)
+            Me.cmdSave.Enabled = True
+            Exit Sub
         End If
 
         ' A negative result returns focus to the date with no message here.
@@ -138,9 +140,9 @@ Partial Friend Class frmDocumentRecodring
                 mystyle = MsgBoxStyle.OkOnly
                 Message.Msg(MsgStr, mystyle)
                 fgList.Focus()
-                fgList.Col = 6
+                fgList.Col = 3
                 fgList.Row = i
-                fgList.ShowCell(i, 6)
+                fgList.ShowCell(i, 3)
                 Me.cmdSave.Enabled = True
                 Exit Sub
 
@@ -316,6 +318,8 @@ ErrorHandler:
             all_ok = False
         End If
         DevTools.QueryErrors(False)
+        fgList.Rows = fgList.Rows + 1
+        Me.cmdSave.Enabled = True
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -501,7 +505,7 @@ errhand:
             fgList.Focus()
         Else
             msgstr = " عدم ثبت پيش نويس"
-            MsgStyle = MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal
+            MsgStyle = MsgBoxStyle.Critical + MsgBoxStyle.SystemModal
             Message.Msg(msgstr, MsgStyle)
         End If
         Me.Cursor = Cursors.Default
@@ -544,10 +548,11 @@ errhand:
             Exit Sub
         End If
 
-        ' The copy is marked as new. AutoFlag and DocModFlag are reset so that the early exits in
-        ' cmdSave_Click do not block it, and the editable state makes the save assign a fresh
-        ' TempDocNo.
+        ' The copy is marked as new. AlDocNo, AutoFlag and DocModFlag are reset so that the early
+        ' exits in cmdSave_Click do not block it, and the editable state makes the save assign a
+        ' fresh TempDocNo.
         TempDocNo.Text = "جديد"
+        AlDocNo.Text = "0"
 
 
         AutoFlag = 0
@@ -604,9 +609,9 @@ errhand:
         For i = fgList.Selection.TopRow To fgList.Selection.BottomRow
             SltRow.Add(i)
         Next
-        ' Runs to Rows - 1, so the trailing entry row is also removed when it is outside the
+        ' Runs to Rows - 2, so the trailing entry row is kept even when it is outside the
         ' selection.
-        For i = 1 To fgList.Rows - 1
+        For i = 1 To fgList.Rows - 2
             If Not SltRow.Contains(i) Then
                 unSltRow.Add(i)
             End If
