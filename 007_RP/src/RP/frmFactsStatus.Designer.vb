@@ -366,7 +366,7 @@ Partial Class frmFactsStatus
         Me.RdgCreditdays.Properties.Appearance.BackColor = System.Drawing.Color.Ivory
         Me.RdgCreditdays.Properties.Appearance.Options.UseBackColor = True
         Me.RdgCreditdays.Properties.Columns = 2
-        Me.RdgCreditdays.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "همه"), New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "روز")})
+        Me.RdgCreditdays.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(True, "همه"), New DevExpress.XtraEditors.Controls.RadioGroupItem(False, "روز")})
         Me.RdgCreditdays.Size = New System.Drawing.Size(193, 26)
         Me.RdgCreditdays.TabIndex = 70
         '
@@ -516,7 +516,7 @@ Partial Class frmFactsStatus
         Me.Appearance.Options.UseFont = True
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.CmdSave
+        Me.CancelButton = Me.CmdExit
         Me.ClientSize = New System.Drawing.Size(1325, 780)
         Me.Controls.Add(Me.MainSplit)
         Me.Cursor = System.Windows.Forms.Cursors.Default
