@@ -93,7 +93,11 @@ Friend Class frmFactsStatus
                 Next
                 ' The loop leaves a trailing " , ". InStrRev is 1-based and Remove is 0-based,
                 ' hence the -1. "(3 , 7 , " becomes "(3 , 7  )".
-                CndInvUserAcc = CndInvUserAcc.Remove(InStrRev(CndInvUserAcc, ",") - 1, 1) & ")"
+                If dtUserAcc.Rows.Count = 0 Then
+                    CndInvUserAcc = "(NULL)"
+                Else
+                    CndInvUserAcc = CndInvUserAcc.Remove(InStrRev(CndInvUserAcc, ",") - 1, 1) & ")"
+                End If
                 Condition = Condition & " AND I.InvCode In " & CndInvUserAcc
             End If
 
@@ -251,7 +255,7 @@ Err1:
         On Error GoTo Err1
         Dim ErrNum As Int32
         Dim sf As New SaveFileDialog, path As String = ""
-        On Error Resume Next
+        On Error GoTo Err1
         sf.Filter = "Excel files (*.xlsx)|*.xlsx"
         sf.Title = "ذخیره فایل اکسل"
         sf.DefaultExt = "xlsx"
