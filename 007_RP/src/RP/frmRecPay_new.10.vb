@@ -80,6 +80,7 @@ Partial Friend Class frmRecPay_new
             End If
             .ShowDialog()
         End With
+        f.Dispose()
         f = Nothing
         If fvpBaseNo <> 0 Then
             pOutYear.Text = fvpBaseYear
@@ -384,6 +385,7 @@ ErrHand:
         ' replaced grid content.
         fgList_AfterRowColChange(Me.fgList, New C1.Win.C1FlexGrid.RangeEventArgs(fgList.GetCellRange(-1, -1), fgList.GetCellRange(fgList.Row, fgList.Col)))
         Me.txtTotal.Text = "0"
+        Me.txtdiffTotalcreditdays.Text = "0"
         For i As Integer = 1 To Me.fgList.Rows - 1
             ' Only positive amounts in column 5 count. The second running value weights each
             ' amount by its credit days in column 7. For example, 100 at 30 days plus 200 at 10
