@@ -122,10 +122,10 @@ Partial Class frmRecPay_new
                                             IIf(VSList(rwCntr, VSList.ColIndex(FieldNames(colCntr))) = True, "1", "0")
                                     Else
                                         ' Any text that Val reads as zero, including non-numeric
-                                        ' text, is written as 0. Otherwise the cell text is
-                                        ' inserted unquoted.
+                                        ' text, is written as 0. Otherwise the number Val reads,
+                                        ' with comma separators removed, is inserted unquoted.
                                         Fv = Fv + IIf(Fv = "", "", " , ") + _
-                                            IIf(Val(VSList.TextMatrix(rwCntr, VSList.ColIndex(FieldNames(colCntr)))) = 0, "0", VSList.TextMatrix(rwCntr, VSList.ColIndex(FieldNames(colCntr))))
+                                            IIf(Val(VSList.TextMatrix(rwCntr, VSList.ColIndex(FieldNames(colCntr)))) = 0, "0", Trim(Str(Val(Replace(VSList.TextMatrix(rwCntr, VSList.ColIndex(FieldNames(colCntr))), ",", "")))))
                                     End If
                                 End If
                             End If
@@ -259,6 +259,12 @@ Err:
                 If dt.Rows.Count > 0 Then
 
                     ' A new view and popup container are built on every opening.
+                    If PopupContainerFacts IsNot Nothing Then
+                        PopupContainerFacts.Controls.Remove(GridFactSOpen)
+                        txtBaseNo.Properties.PopupControl = Nothing
+                        PopupContainerFacts.Dispose()
+                    End If
+                    If GVFactSOpen IsNot Nothing Then GVFactSOpen.Dispose()
                     GVFactSOpen = New GridView
                     PopupContainerFacts = New PopupContainerControl
 
@@ -387,6 +393,12 @@ Err:
             If dt IsNot Nothing Then
                 If dt.Rows.Count > 0 Then
 
+                    If PopupContainerAccount IsNot Nothing Then
+                        PopupContainerAccount.Controls.Remove(GridAccount)
+                        Account.Properties.PopupControl = Nothing
+                        PopupContainerAccount.Dispose()
+                    End If
+                    If GVAccount IsNot Nothing Then GVAccount.Dispose()
                     GVAccount = New GridView
                     PopupContainerAccount = New PopupContainerControl
 
