@@ -399,7 +399,7 @@ ErrHandler:
                 PushErr("CmdSave: Unknown Error! ", ConLevel)
             End If
         End If
-        cn.Rollback()
+        If cn IsNot Nothing AndAlso cn.Connection IsNot Nothing Then cn.Rollback()
         PushErr("CmdSAve: Can't Complete The Operations!", ConLevel)
         DevTools.QueryErrors(False)
     End Sub
@@ -474,9 +474,10 @@ ErrHandler:
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Exit Sub
 ErrHandler:
-        ' Only error 20507 is handled. It retries the print with the same report file names under
-        ' SisRep instead of indiv. Any other error leaves the method with no message.
+        ' Error 20507 retries the print with the same report file names under
+        ' SisRep instead of indiv. Any other error is shown in a message.
         If Err.Number = 20507 Then
+            If rs Is Nothing Then Resume Next
             Err.Clear()
             'form for first
             If rs.Rows(0).Item(0) = 1 Then
@@ -491,6 +492,9 @@ ErrHandler:
             Report1.WindowShowPrintSetupBtn = True
             Report1.Action = 1
             Me.Cursor = System.Windows.Forms.Cursors.Default
+        Else
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            MsgBox(Err.Description)
         End If
     End Sub
 
