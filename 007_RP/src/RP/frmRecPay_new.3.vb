@@ -31,6 +31,7 @@ Partial Friend Class frmRecPay_new
         If dcAllItem.Rows(0)("ReceiveNo") = 0 Then Exit Sub
 
         cmdRet_Click()
+        If Cstate = ((Pub1.RecState.MODI)) Then Exit Sub
 
         FinancYear.Text = RecYear '2/7/2012
 
@@ -64,6 +65,7 @@ Partial Friend Class frmRecPay_new
         If dcAllItem.Rows(0)("ReceiveNo") = 0 Then Exit Sub
 
         cmdRet_Click()
+        If Cstate = ((Pub1.RecState.MODI)) Then Exit Sub
 
         FinancYear.Text = RecYear '2/7/2012
 
@@ -147,6 +149,7 @@ Partial Friend Class frmRecPay_new
         Dim dcAllItem As DataTable = SQLLib.SelectX(iOrName, Nothing, " ReceiveNo ", True, 0, 200, False, False, 3600)
         If dcAllItem.Rows.Count = 0 Then Exit Sub
         cmdRet_Click()
+        If Cstate = ((Pub1.RecState.MODI)) Then Exit Sub
         FinancYear.Text = dcAllItem.Rows(0)("Financyear")
         ReceiveNo.Text = dcAllItem.Rows(0)("ReceiveNo")
         ReceiveNo_KeyDown(ReceiveNo, New KeyEventArgs(Keys.Enter Or Keys.Shift))
@@ -177,6 +180,7 @@ Partial Friend Class frmRecPay_new
 
         If dcAllItem1.Rows.Count = 0 Then Exit Sub
         cmdRet_Click()
+        If Cstate = ((Pub1.RecState.MODI)) Then Exit Sub
         FinancYear.Text = dcAllItem1.Rows(0)("Financyear")
         ReceiveNo.Text = dcAllItem1.Rows(0)("ReceiveNo")
         ReceiveNo_KeyDown(ReceiveNo, New KeyEventArgs(Keys.Enter Or Keys.Shift))
