@@ -128,11 +128,11 @@ Partial Friend Class frmRecPay_new
 			' The trailing AND is completed by the BaseType branch below.
 			Dim strSQL1 As String = "TypeNo =" & adcRecPayType.Current("BaseTypeNo") & " AND FinancYear = " & Val(txtBaseYear.Text) & " AND "
 			If txtBaseNo.Visible Then
-				' Scans rows 1 to Rows-2, skipping header row 0 and the last row. Column 2 holds
+				' Scans rows 1 to Rows-2, skipping header row 0, the last row and the row being edited. Column 2 holds
 				' the reference number. Rows checked before a match are reset to black, and the
 				' first match is marked red.
 				For i = 1 To .Rows - 2
-					If Trim(fgList.TextMatrix(i, 2)) = Trim(txtBaseNo.Text) Then
+					If i <> .Row AndAlso Trim(fgList.TextMatrix(i, 2)) = Trim(txtBaseNo.Text) Then
 						MsgBox(" این سطربا شماره مرجع مشابه در ردیف های قرمز موجود است -تکراری")
 						fgList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpForeColor, i, 5) = Color.Red
 						txtBaseNo.Focus()
@@ -205,6 +205,7 @@ Partial Friend Class frmRecPay_new
 			End If
 			.Row = .Row + 1
 			.TopRow = .Rows - 1
+			calcRem()
 			' With no description chosen, column 9 (RPID) of the saved row and its detail code
 			' carry over to the next entry. Non-zero amounts are reset to the remaining values.
 			If RPDsc.Text = "" Then
