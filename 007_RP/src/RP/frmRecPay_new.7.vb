@@ -36,6 +36,7 @@ Namespace RP
                 ' Only lines with a positive amount in column 5 count toward the total. For
                 ' example, amounts of 1000, -200 and 2500 give 3500.
                 txtTotal.Text = "0"
+                txtdiffTotalcreditdays.Text = "0"
                 For I = 1 To fgList.Rows - 1
                     If Val(fgList.ValueMatrix(I, 5)) > 0 Then
                         txtTotal.Text = JMPUB.Tools.PriceFormat(CStr(Val(txtTotal.Text) + fgList.ValueMatrix(I, 5)))
@@ -64,6 +65,7 @@ Namespace RP
                 fgList_AfterRowColChange(fgList, New C1.Win.C1FlexGrid.RangeEventArgs(fgList.GetCellRange(-1, -1), fgList.GetCellRange(fgList.Row, fgList.Col)))
 
                 txtTotal.Text = "0"
+                txtdiffTotalcreditdays.Text = "0"
                 For I = 1 To fgList.Rows - 1
                     If Val(fgList.ValueMatrix(I, 5)) > 0 Then
                         txtTotal.Text = JMPUB.Tools.PriceFormat(CStr(Val(txtTotal.Text) + fgList.ValueMatrix(I, 5)))
