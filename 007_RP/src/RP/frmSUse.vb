@@ -31,6 +31,7 @@ Friend Class frmSUse
             srchDescPublic(enmSearchCode.srchRPGroup, txtgrpRPCode, txtgrpRPDesc, False)
             AstCode_Valid(AstCode, AstDesc)
             RPDsc.Text = rs.Rows(0)("RPDsc")
+            cmbBaseType.SelectedIndex = IIf(rs.Rows(0)("BaseType") = 5, 2, IIf(rs.Rows(0)("BaseType") = 3, 1, 0))
             If cmbBaseType.SelectedIndex <> 0 Then
                 dtcBaseTypeNo.SelectedValue = IIf(IsDBNull(rs.Rows(0)("BaseTypeNo")), "", rs.Rows(0)("BaseTypeNo"))
                 dtcBaseTypeNo.Visible = True
@@ -47,6 +48,7 @@ Friend Class frmSUse
                 txtMaliatAstCode.Text = ""
                 txtMaliatAstDesc.Text = ""
             End If
+            adcRPTypeSource.Position = adcRPTypeSource.Find("RPID", rs.Rows(0)("RPID"))
             Me.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.PixelsToTwipsY(adcRPType.Height))
             adcRPType.Visible = True
             cmdSave.Enabled = False
@@ -62,13 +64,13 @@ Friend Class frmSUse
         Return n.ToString(Globalization.CultureInfo.InvariantCulture)
     End Function
     Private Sub AstCode_Valid(ByRef pAstCode As TextBox, ByRef pAstDesc As TextBox)
-        If Val(pAstCode.Text) <= 0 Then
+        If Val(pAstCode.Text) <= 0 OrElse SqlNumber(pAstCode.Text) Is Nothing Then
             pAstCode.Text = ""
             pAstDesc.Text = ""
             Exit Sub
         End If
         Dim rs As DataTable
-        cond = " AstAccCode = " & pAstCode.Text
+        cond = " AstAccCode = " & SqlNumber(pAstCode.Text)
         rs = UseX("A_AstAccIdent", (cond), Nothing, "", 0, 200, False, 3600)
         If rs.Rows.Count = 0 Then
             pAstCode.Text = ""
@@ -361,12 +363,6 @@ Friend Class frmSUse
         cond = "RPCode = " & Str(RPCode) & " And " & "RPID = " & (sRPID)
         rs = New DataView(UseX("RecPayType", cond, Nothing, "", 0, 200, False, 3600))
         If (rs.Count = 0) Then
-            cmdDel.Enabled = True
-            adcRPType.Visible = True
-            RPID.Enabled = False
-            Me.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.PixelsToTwipsY(adcRPType.Height))
-            ModFlag = True
-            cmdIns.Text = "اضافه"
             SQLst = "INSERT INTO RecPayType(RPCode,RPID,AstCode,"
             SQLValues = Str(RPCode) & "," & sRPID & "," & Val(AstCode.Text) & ","
             If sGrpCode IsNot Nothing Then
@@ -420,16 +416,24 @@ Friend Class frmSUse
 
             SQLst = SQLst & ")" & " VALUES (" & SQLValues & ")"
 
-            RecCount = Str(Val(RecCount) + 1)
             If (ExecuteX(SQLst, False, 200, False, True, 0, Nothing)) < 0 Then
                 GoTo L0
             End If
+            cmdDel.Enabled = True
+            adcRPType.Visible = True
+            RPID.Enabled = False
+            Me.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.PixelsToTwipsY(adcRPType.Height))
+            ModFlag = True
+            cmdIns.Text = "اضافه"
+            RecCount = Str(Val(RecCount) + 1)
         Else
             SQLUpd = "UPDATE RecPayType SET AstCode ="
             SQLUpd = SQLUpd & Val(AstCode.Text) & ","
             If sGrpCode IsNot Nothing Then
                 SQLUpd = SQLUpd & "GrpCode ="
                 SQLUpd = SQLUpd & sGrpCode & ","
+            Else
+                SQLUpd = SQLUpd & "GrpCode = NULL,"
             End If
             SQLUpd = SQLUpd & "RPDsc ="
             SQLUpd = SQLUpd & "'" & Replace(RPDsc.Text, "'", "''") & "',"
@@ -518,7 +522,7 @@ L0:
             adcRPType.Visible = True
             cmdSave.Enabled = False
             RPID.Enabled = False
-            If adcRPTypeSource.Position > 0 Then
+            If adcRPTypeSource.Count > 0 Then
                 cmdDel.Enabled = True
             Else
                 cmdDel.Enabled = False
@@ -544,12 +548,16 @@ L0:
         End If
         Err.Clear()
         On Error GoTo L0
+        If (ExecuteX("DELETE FROM RecPayType WHERE RPCode =" & Str(RPCode) & " AND RPID =" & SqlNumber(CStr(adcRPTypeSource.Current("RPID"))), False, 200, False, True, 0, Nothing)) < 0 Then
+            MsgBox("حذف انجام نشد")
+            Exit Sub
+        End If
         adcRPTypeSource.RemoveCurrent()
         RecCount = Str(Val(RecCount) - 1)
         adcRPTypeSource.MoveNext()
         If adcRPTypeSource.Position = adcRPTypeSource.Count - 1 Then
             adcRPTypeSource.ResumeBinding()
-            If adcRPTypeSource.Position = adcRPTypeSource.Count - 1 Then
+            If adcRPTypeSource.Count = 0 Then
                 cmdIns_Click(cmdIns, New System.EventArgs())
             End If
         End If
