@@ -9,6 +9,7 @@ Friend Class frmsrchTmpAl
     Private Sub Command1_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Command1.Click
         ' pf starts as a fresh entry form that is never shown, so the caller must set pf to its
         ' own entry form before showing this dialog, or the number goes nowhere.
+        If txtTmp.Text = "" And txtAl.Text <> "" Then txtAl_KeyPress(txtAl, New KeyPressEventArgs(ChrW(13)))
         pf.TempDocNo.Text = txtTmp.Text
         Me.Close()
     End Sub
