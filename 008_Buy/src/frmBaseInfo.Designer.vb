@@ -47,7 +47,7 @@ Partial Class frmBaseInfo
 		Me.ControlBox = False
 		Me.KeyPreview = True
 		Me.MaximizeBox = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
 		Me.MinimizeBox = False
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
