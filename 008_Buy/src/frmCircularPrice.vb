@@ -160,7 +160,7 @@ Friend Class frmCircularPrice
         CmdSave = Pub1.MyCn.BeginTransaction
         '************************************************************************************************************************
         If criteria = "جدید" Then
-            TmpTbl = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeH ", CmdSave, "", True, 0, 200, False, False, 3600)
+            TmpTbl = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeH WITH (UPDLOCK, HOLDLOCK) ", CmdSave, "", True, 0, 200, False, False, 3600)
             If IsDBNull(TmpTbl.Rows(0).Item("PId")) Then
                 criteria = "1"
             Else
@@ -194,18 +194,24 @@ Friend Class frmCircularPrice
             ElseIf fgList.TextMatrix(RowId, ClFlag) = "DELETE" And fgList.TextMatrix(RowId, ClPId) <> "" Then
                 If TryFormatNumber(fgList.TextMatrix(RowId, ClPId), numPId) And TryFormatNumber(fgList.TextMatrix(RowId, ClGoodCode), numGoodCode) Then
                     Expression = "DELETE From GoodPriceType Where PId=" & numPId & " And GoodCode =" & numGoodCode
-                    SQLLib.ExecuteX(Expression, False, 200, False, True, 0, CmdSave)
+                    If SQLLib.ExecuteX(Expression, False, 200, False, True, 0, CmdSave) < 0 Then GoTo mError
+                Else
+                    GoTo mError
                 End If
             ElseIf fgList.TextMatrix(RowId, ClFlag) = "EDIT" And fgList.TextMatrix(RowId, ClPId) <> "" Then
                 If TryFormatNumber(fgList.TextMatrix(RowId, ClPfprice), numPf) And TryFormatNumber(fgList.TextMatrix(RowId, ClPsprice), numPs) And TryFormatNumber(fgList.TextMatrix(RowId, ClPuprice), numPu) And TryFormatNumber(fgList.TextMatrix(RowId, ClPId), numPId) And TryFormatNumber(fgList.TextMatrix(RowId, ClGoodCode), numGoodCode) Then
                     Expression = "UPDATE GoodPriceType SET " & " Pfprice=" & numPf & " ,Psprice=" & numPs & " ,Puprice=" & numPu & " WHERE PId=" & numPId & " And GoodCode =" & numGoodCode
-                    SQLLib.ExecuteX(Expression, False, 200, False, True, 0, CmdSave)
+                    If SQLLib.ExecuteX(Expression, False, 200, False, True, 0, CmdSave) < 0 Then GoTo mError
+                Else
+                    GoTo mError
                 End If
             ElseIf fgList.TextMatrix(RowId, ClFlag) = "EDIT" Or fgList.TextMatrix(RowId, ClFlag) = "ADD" Then
 
                 If TryFormatNumber(fgList.TextMatrix(RowId, ClGoodCode), numGoodCode) And TryFormatNumber(fgList.TextMatrix(RowId, ClPfprice), numPf) And TryFormatNumber(fgList.TextMatrix(RowId, ClPsprice), numPs) And TryFormatNumber(fgList.TextMatrix(RowId, ClPuprice), numPu) Then
                     Expression = "INSERT GoodPriceType( GoodCode,Pfprice,Psprice,Puprice,PId) Values(" & numGoodCode & ", " & numPf & " ," & numPs & " ," & numPu & " ," & criteria & ")"
-                    SQLLib.ExecuteX(Expression, False, 200, False, True, 0, CmdSave)
+                    If SQLLib.ExecuteX(Expression, False, 200, False, True, 0, CmdSave) < 0 Then GoTo mError
+                Else
+                    GoTo mError
                 End If
             Else
 
@@ -216,7 +222,7 @@ Friend Class frmCircularPrice
         CheckFlag = False
         MsgBox(".اطلاعات ثبت گرديد", MsgBoxStyle.MsgBoxRight)
         HeaderSource.DataSource = SQLLib.UseX("GoodPriceTypeH", "", Nothing, "PId", 0, 200, False, 3600)
-        HeaderSource.CurrencyManager.Position = HeaderSource.Find("PId", txtPId.Text)
+        HeaderSource.CurrencyManager.Position = HeaderSource.Find("PId", criteria)
 
 
         '************************************************************************************************************************
@@ -489,7 +495,8 @@ mError:
         mskindate.Text = Pub1.curDate
         mskFromdate.Text = Pub1.curDate
         For RowId = 1 To FlexDetail.Rows - 1
-            FlexDetail.TextMatrix(RowId, ClFlag) = "ADD"
+            If FlexDetail.TextMatrix(RowId, ClFlag) <> "DELETE" Then FlexDetail.TextMatrix(RowId, ClFlag) = "ADD"
+            FlexDetail.TextMatrix(RowId, ClPId) = ""
         Next
         txtPref.Text = ""
         mskTodate.Text = ""
@@ -514,7 +521,12 @@ mError:
 
 
         If e.KeyCode = Keys.Delete Or e.KeyCode = Keys.Back Then
-            FlexDetail.RemoveItem(FlexDetail.Row)
+            If FlexDetail.TextMatrix(FlexDetail.Row, ClPId) <> "" And FlexDetail.TextMatrix(FlexDetail.Row, ClFlag) <> "ADD" Then
+                FlexDetail.RowHidden(FlexDetail.Row) = True
+                FlexDetail.TextMatrix(FlexDetail.Row, ClFlag) = "DELETE"
+            Else
+                FlexDetail.RemoveItem(FlexDetail.Row)
+            End If
         End If
 
         If e.KeyCode = Keys.Enter And FlexDetail.TextMatrix(FlexDetail.Row, FlexDetail.Col).Trim <> "" Then
@@ -529,6 +541,12 @@ mError:
         Dim ExitFlag As Boolean
 
         MyCol = tCol + 1
+        If MyCol >= Vsf.Cols Then
+            MyCol = 1
+            If tRow <> Vsf.Rows - 1 Then
+                Vsf.Row = tRow + 1
+            End If
+        End If
         ExitFlag = False
         Do While Not ExitFlag
             If Not Vsf.ColHidden(MyCol) And Vsf.ColumnCollection(MyCol).AllowEditing Then
@@ -614,6 +632,7 @@ mError:
 
         If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Filepath = saveFileDialog.FileName
+            On Error GoTo errHandler
             FlexDetail.SaveExcel(Filepath, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells Or C1.Win.C1FlexGrid.FileFlags.OpenXml)
         End If
         saveFileDialog.Dispose()
