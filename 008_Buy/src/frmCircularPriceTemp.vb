@@ -97,7 +97,9 @@ Partial Friend Class frmCircularPriceTemp
                 End If
             End If
         End If
-        ReportFG_ThisForm(SelectCmd, FlexDetail, "GP.PId = " & HeaderSource.Current("PId").ToString(), , False, False, , , "GP.GoodCode")
+        Dim pos As Integer = HeaderSource.Find("PId", PId)
+        If pos >= 0 Then HeaderSource.CurrencyManager.Position = pos
+        ReportFG_ThisForm(SelectCmd, FlexDetail, "GP.PId = " & PId.ToString(), , False, False, , , "GP.GoodCode")
         txtPId.Text = HeaderSource.Current("PId")
     End Sub
 
@@ -170,11 +172,11 @@ Partial Friend Class frmCircularPriceTemp
                 PId = (LastPriceTypH.Rows.Item(0).Item("PId") + 1).ToString()
             End If
             qry = " INSERT INTO  GoodPriceTypeHT (PId,InDate,FromDate,ToDate,Pref,UserCodeS,UserNameS,State) VALUES ("
-            qry = qry & PId & "," & DateConvert.DtoN(mskindate.Text) & "," & DateConvert.DtoN(mskFromdate.Text) & "," & DateConvert.DtoN(mskTodate.Text) & "," & txtPref.Text & "," & MyUserCode & ",'" & Replace(MyUserName, "'", "''") & "'," & cmbStatus.SelectedIndex & ")"
+            qry = qry & PId & "," & DateConvert.DtoN(mskindate.Text) & "," & DateConvert.DtoN(mskFromdate.Text) & "," & DateConvert.DtoN(mskTodate.Text) & "," & SqlNumber(txtPref.Text) & "," & MyUserCode & ",'" & Replace(MyUserName, "'", "''") & "'," & cmbStatus.SelectedIndex & ")"
             insert = True
         Else
             qry = " UPDATE GoodPriceTypeHT SET "
-            qry = qry & "InDate =" & DateConvert.DtoN(mskindate.Text) & ", FromDate =" & DateConvert.DtoN(mskFromdate.Text) & ", ToDate =" & DateConvert.DtoN(mskTodate.Text) & ", Pref =" & txtPref.Text & " , UserCodeS =" & MyUserCode & " , UserNameS ='" & Replace(MyUserName, "'", "''") & "'"
+            qry = qry & "InDate =" & DateConvert.DtoN(mskindate.Text) & ", FromDate =" & DateConvert.DtoN(mskFromdate.Text) & ", ToDate =" & DateConvert.DtoN(mskTodate.Text) & ", Pref =" & SqlNumber(txtPref.Text) & " , UserCodeS =" & MyUserCode & " , UserNameS ='" & Replace(MyUserName, "'", "''") & "'"
             qry = qry & " Where PId =" & PId
             insert = False
         End If
@@ -182,11 +184,13 @@ Partial Friend Class frmCircularPriceTemp
         If CountInsert < 0 Then GoTo MyRollbackHandler
 
         For i = 1 To fgList.Rows - 1
+            If i > fgList.Rows - 1 Then Exit For
             If fgList.TextMatrix(i, ClFlag) = "NOEDIT" Then
                 GoTo ContinueFor
             End If
             If fgList.TextMatrix(i, ClFlag) = "DELETE" And fgList.TextMatrix(i, ClPId) = "" Then
                 fgList.RemoveItem(i)
+                i -= 1
                 GoTo ContinueFor
             End If
             If fgList.TextMatrix(i, ClFlag) = "DELETE" And fgList.TextMatrix(i, ClPId) <> "" Then
@@ -211,7 +215,7 @@ ContinueFor:
         HeaderSource.DataSource = SQLLib.UseX("GoodPriceTypeHT", "", , "FromDate,PId")
 
         If insert Then
-            HeaderSource.MoveLast()
+            HeaderSource.CurrencyManager.Position = HeaderSource.Find("PId", PId)
         Else
             HeaderSource.CurrencyManager.Position = HeaderSource.Find("PId", txtPId.Text)
         End If
@@ -433,6 +437,7 @@ MyErrorHandler:
         Dim myTrans As System.Data.SqlClient.SqlTransaction
         Dim TranBegin As Boolean
         Dim ErrLevel As Short
+        Dim delId As Integer
         If Not UserAcR.IsDel Then
             Msg("اجازه حذف نداريد")
 
@@ -443,14 +448,14 @@ MyErrorHandler:
             Exit Sub
         End If
 
-        If txtPId.Text = "جدید" Then
+        If txtPId.Text = "جدید" OrElse Not Integer.TryParse(txtPId.Text.Trim(), delId) Then
             MsgBox("بخش نامه فوق هنوز ثبت نشده است")
             Exit Sub
         End If
         If (MsgBox("آیا میخواهید بخش نامه فوق حذف گردد؟", vbYesNo, "توجه") = MsgBoxResult.Yes) Then
             myTrans = MyCn.BeginTransaction
             TranBegin = True
-            If SQLLib.ExecuteX("Delete From GoodPriceTypeHT Where PId =" & txtPId.Text, , , False, True, , myTrans) < 0 Then GoTo MyRollbackHandler
+            If SQLLib.ExecuteX("Delete From GoodPriceTypeHT Where PId =" & delId, , , False, True, , myTrans) < 0 Then GoTo MyRollbackHandler
             myTrans.Commit()
 
             TranBegin = False
@@ -492,6 +497,7 @@ MyRollbackHandler:
         Dim i As Integer
         For i = 1 To FlexDetail.Rows - 1
             FlexDetail.TextMatrix(i, ClFlag) = "ADD"
+            FlexDetail.TextMatrix(i, ClPId) = ""
         Next
 
         txtPref.Text = ""
@@ -639,6 +645,7 @@ MyRollbackHandler:
 
 
         For i = 1 To fgList.Rows - 1
+            If fgList.TextMatrix(i, ClFlag) = "DELETE" Then Continue For
             InsertCmd = "INSERT GoodPriceType( GoodCode,Pfprice,Psprice,Puprice,PId) Values('" _
                                                 & Replace(fgList.TextMatrix(i, ClGoodCode), "'", "''") & "', " _
                                                 & SqlNumber(fgList.TextMatrix(i, ClPfprice)) & " ," & SqlNumber(fgList.TextMatrix(i, ClPsprice)) & " ," _
@@ -762,7 +769,7 @@ MyRollbackHandler:
         Dim ErrLevel As Integer
         Dim excelSaveFileDialog As New SaveFileDialog
         Dim excelLocation As String = ""
-        On Error Resume Next
+        On Error GoTo MyErrorHandler
         excelSaveFileDialog.Filter = "Excel files (*.xlsx)|*.xlsx"
         excelSaveFileDialog.Title = "ذخیره فایل اکسل"
 
@@ -982,6 +989,11 @@ MyErrorHandler:
 
         cmd = String.Format("SELECT  GP.GoodCode, GP.Pfprice,GP.Psprice,GP.Puprice FROM GoodPriceTypeT  GP WHERE GP.PId={0}", txtPId.Text)
         tbl = SQLLib.SelectX(cmd)
+        Dim gridCount As Integer = 0
+        For r As Integer = 1 To FlexDetail.Rows - 1
+            If FlexDetail.TextMatrix(r, ClFlag) <> "DELETE" Then gridCount += 1
+        Next
+        If gridCount <> tbl.Rows.Count Then Return False
 
         For Each row As DataRow In tbl.Rows
             Dim ind = FlexDetail.FindRow(CStr(row("GoodCode")), 0, ClGoodCode)
