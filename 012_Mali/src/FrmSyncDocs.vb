@@ -137,7 +137,7 @@ Public Class frmSyncDocs
 L1:
         If Not SQLLib.CheckAdoErr(Err, ErrNo, False) Then
             If Not SQLLib.CheckVBErr(ErrNo) Then
-                Call SQLLib.PushErr("Table Names: Unknown Error For Sync Shcema! " & e.Result.ToString, ErrNo)
+                Call SQLLib.PushErr("Table Names: Unknown Error For Sync Shcema! " & CStr(e.Result), ErrNo)
             End If
         End If
         ' With Cancel set, RunWorkerCompleted takes its Cancelled branch. The result text is then
