@@ -82,7 +82,7 @@ Friend Class documentCheck
             With documentInfo
                 ' A checked box cannot be edited, so it can only be cleared by checking another,
                 ' and one of the three always stays checked.
-                If .Cell(CType(1, C1.Win.C1FlexGrid.Classic.CellPropertySettings), eventArgs.Row, eventArgs.Col, eventArgs.Row, eventArgs.Col) = C1.Win.C1FlexGrid.Classic.CellCheckedSettings.flexChecked Then
+                If .Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpChecked, eventArgs.Row, eventArgs.Col, eventArgs.Row, eventArgs.Col) = C1.Win.C1FlexGrid.Classic.CellCheckedSettings.flexChecked Then
                     eventArgs.Cancel = True
                 End If
             End With
