@@ -181,6 +181,7 @@ l_ErrHnd:
 
         DevTools.QueryErrors(False)
 
+        cmdSave.Enabled = True
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -227,9 +228,9 @@ l_ErrHnd:
         ' The closing number goes on this year's row and the opening number on next year's row.
         Sql = "Update A_FinancYearInf set EndDocNo = " & EDocNo.Text & " where FinancYear = " & thisYear
         ' A negative result from ExecuteX jumps to the rollback path.
-        If SQLLib.ExecuteX(Sql, False, 200, False, True, 0, Nothing) < 0 Then GoTo l_ErrHnd
+        If SQLLib.ExecuteX(Sql, False, 200, False, True, 0, myTran) < 0 Then GoTo l_ErrHnd
         Sql = "Update A_FinancYearInf set StartDocNo = " & SDocNo.Text & " where FinancYear = " & (thisYear + 1)
-        If SQLLib.ExecuteX(Sql, False, 200, False, True, 0, Nothing) < 0 Then GoTo l_ErrHnd
+        If SQLLib.ExecuteX(Sql, False, 200, False, True, 0, myTran) < 0 Then GoTo l_ErrHnd
         Call myTran.Commit()
         Message.Msg(".ثبت انجام شد", MsgBoxStyle.OkOnly)
         Exit Sub
