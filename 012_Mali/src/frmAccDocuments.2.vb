@@ -116,9 +116,9 @@ L1:
 
         A_DetailAccIdent.ResetCurrentItem()
         ' An empty code is searched as "0".
-        A_DetailAccIdent.Find("DetailAccCode", IIf(fgList.TextMatrix(fgList.Row, 1) = "", "0", fgList.TextMatrix(fgList.Row, 1)))
+        Dim idx As Integer = A_DetailAccIdent.Find("DetailAccCode", IIf(fgList.TextMatrix(fgList.Row, 1) = "", "0", fgList.TextMatrix(fgList.Row, 1)))
 
-        If A_DetailAccIdent.Count = 0 Then
+        If idx < 0 Then
 
             msgText = "حساب تفصيل معتبر نيست"
             Call Msg(msgText, vbOKOnly)
@@ -128,7 +128,7 @@ L1:
             Exit Sub
         End If
 
-        fgList.TextMatrix(fgList.Row, 9) = A_DetailAccIdent(0)("DetailAccDesc")
+        fgList.TextMatrix(fgList.Row, 9) = A_DetailAccIdent(idx)("DetailAccDesc")
 
         ' Looks for existing items with this pair of codes. If there are none, the wait message is
         ' shown and the user hears two beeps.
@@ -139,7 +139,7 @@ L1:
             Beep()
             Beep()
         End If
-        AccDesc.Text = AccDesc.Text & " - " & A_DetailAccIdent(0)("DetailAccDesc")
+        AccDesc.Text = AccDesc.Text & " - " & A_DetailAccIdent(idx)("DetailAccDesc")
 
 
 
