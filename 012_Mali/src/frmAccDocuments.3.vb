@@ -296,6 +296,7 @@ L1:
         ' next read reloads it.
         If iret >= 0 Then
             Beep()
+            DocStatus = cmbDocStatus.SelectedIndex
             A_AccDocuments.Table.Reset()
 
         Else
