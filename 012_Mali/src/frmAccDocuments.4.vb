@@ -254,6 +254,7 @@ Partial Friend Class frmAccDocuments
                 Dim swapValue As String = fgList.TextMatrix(eventArgs.Row, 4)
                 fgList.TextMatrix(eventArgs.Row, 4) = fgList.TextMatrix(eventArgs.Row, 5)
                 fgList.TextMatrix(eventArgs.Row, 5) = swapValue
+                calcSum()
             End If
         End If
     End Sub
@@ -284,12 +285,12 @@ Partial Friend Class frmAccDocuments
             adcdoc.Find("tempdocno", TempDocNo.Text)
             If adcdoc.Position <> 1 Then adcdoc.MovePrevious()
         End If
-        If adcdoc.Position <> 1 And adcdoc.Position <> adcdoc.Count - 1 Then
+        If TempDocNo.Text = "جديد" Or (adcdoc.Position <> 1 And adcdoc.Position <> adcdoc.Count - 1) Then
             ' With WhenExit set, the user must answer Yes before the shown voucher is replaced.
             If WhenExit Then
                 If JMPUB.Message.Msg(12, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal) <> MsgBoxResult.Yes Then Exit Sub
             End If
-            TempDocNo.Text = Trim(Str(adcdoc(0)("TempDocNo")))
+            TempDocNo.Text = Trim(Str(adcdoc(IIf(TempDocNo.Text = "جديد", adcdoc.Position, 0))("TempDocNo")))
             TempDocNo_Valid()
         End If
 
