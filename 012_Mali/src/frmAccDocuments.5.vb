@@ -124,8 +124,8 @@ Partial Friend Class frmAccDocuments
         ' Enter moves from the description to the grid at column 2. Other keys go to the shared
         ' key handler.
         If KeyCode = 13 Then 'Enter
-            fgList.Focus()
             fgList.Enabled = True
+            fgList.Focus()
             fgList.Col = 2
         Else
             JMPUB.Tools.MoveHandle(CShort(KeyCode))
@@ -472,6 +472,7 @@ L0:
             End If
             Call DevTools.QueryErrors(False)
             Me.Cursor = Cursors.Default
+            cmdSave.Enabled = True
         Else
             Call JMPUB.Message.Msg(" سند بالانس نيست", MsgBoxStyle.Information + MsgBoxStyle.SystemModal)
             cmdSave.Enabled = True
