@@ -105,15 +105,14 @@ Partial Friend Class frmAccOverView
 
             Dim DtView As DataView = New DataView
             DtView = dtDetails.DefaultView
-            If DtView.Count = 0 Then
-                Exit Sub
+            If DtView.Count = 0 And Not UserAcR.IsReadAll Then Exit Sub
+            If DtView.Count > 0 Then
+                DtView.Sort = "Detailcode ASC"
+                TmpFcost = DtView.Item(0).Item("Detailcode")
+
+                DtView.Sort = "Detailcode DESC"
+                TmpTcost = DtView.Item(0).Item("Detailcode")
             End If
-
-            DtView.Sort = "Detailcode ASC"
-            TmpFcost = DtView.Item(0).Item("Detailcode")
-
-            DtView.Sort = "Detailcode DESC"
-            TmpTcost = DtView.Item(0).Item("Detailcode")
             DtView.Dispose()
 
             If UserAcR.IsReadAll = True Then
