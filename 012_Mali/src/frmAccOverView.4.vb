@@ -24,9 +24,9 @@ Partial Friend Class frmAccOverView
 
     Dim qry As String
 
-    ' Any runtime error in this handler skips to the next statement instead of stopping it, so a
-    ' failed step leaves the labels and grids as the previous lines set them.
-    On Error Resume Next
+    ' Any runtime error in this handler jumps to ErrHandler, which hides the loading labels and
+    ' shows the error text.
+    On Error GoTo ErrHandler
     DevTools.MoveHandleKey((KeyCode))
 
     ' 13 is the Enter key; every other key only goes through MoveHandleKey above.
@@ -351,6 +351,15 @@ Partial Friend Class frmAccOverView
       End If 'If Len(SDocDate.Text) = 0 Then
 
     End If ' If KeyCode = 13 Then
+
+    Exit Sub
+ErrHandler:
+    LblLoadDataKol.Visible = False
+    LblLoadDataAst.Visible = False
+    LblLoadDataDet.Visible = False
+    LblLoadDataCost.Visible = False
+    Me.Cursor = Cursors.Default
+    JMPUB.Message.Msg(Err.Description, vbOKOnly)
 
   End Sub
 
