@@ -149,6 +149,8 @@ ErrExit:
 	Private Sub flxAst_KeyPressEdit(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles flxAst.KeyPressEdit
 		Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
 		PrgKeyPress(KeyAscii, KeyMode.tNumAndDot)
+		eventArgs.KeyChar = ChrW(KeyAscii)
+		If KeyAscii = 0 Then eventArgs.Handled = True
 	End Sub
 
 	Private Sub frmAstMap_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
@@ -211,6 +213,7 @@ LoadData_Error:
 		End If
 ErrExit:
 		PushErr("CmdSAve: Can't Complete The Operations!", ErrLevel)
+		flxAst.Redraw = 1
 		DevTools.QueryErrors(False)
 		Me.Cursor = Cursors.Default
 	End Sub
