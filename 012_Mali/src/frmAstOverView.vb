@@ -102,7 +102,7 @@ Friend Class frmAstOverView
     Private Sub dgBallance_Enter(sender As Object, e As EventArgs) Handles dgBallance.Enter
         If adcAstSource.IsBindingSuspended = True Then Exit Sub
         If adcAstSource.Count <= 0 Then Exit Sub
-        If adcAstSource(0)("AccCondition") = 0 Then
+        If adcAstSource.Current("AccCondition") = 0 Then
             cmdDetOverView.Visible = True
         Else
             cmdDetOverView.Visible = False
@@ -116,9 +116,9 @@ Friend Class frmAstOverView
         If adcAstSource.Count <= 0 Then Exit Sub
         Select Case e.KeyCode
             Case Keys.Enter
-                If adcAstSource(0)("AccCondition") = 0 Then
+                If adcAstSource.Current("AccCondition") = 0 Then
                     Dim FrmDetOverView As New Mali.frmDetOverView
-                    FrmDetOverView.Show()
+                    FrmDetOverView.outcall(FinancYear.Text, SDocDate.Text, EDocDate.Text, adcAstSource.Current("AccCode"), adcAstSource.Current("AccDesc"))
                 End If
             Case Keys.Space
                 ' Space in the grid acts like the ledger button.
@@ -170,7 +170,12 @@ Friend Class frmAstOverView
             ' An empty code is filtered as 0 so RowFilter still gets a valid numeric expression,
             ' e.g. "TotalAccCode = 0".
             TotalAccCode = "TotalAccCode = " & IIf(Trim(TotAccCode.Text) = "", "0", Trim(TotAccCode.Text))
-            .RowFilter = TotalAccCode
+            Try
+                .RowFilter = TotalAccCode
+            Catch ex As InvalidExpressionException
+                Message.Msg("اين حساب تعريف نشده است", MsgBoxStyle.OkOnly)
+                Exit Sub
+            End Try
             If .Count = 0 Then  'Record Not Found
                 Message.Msg("اين حساب تعريف نشده است", MsgBoxStyle.OkOnly)
                 Exit Sub
