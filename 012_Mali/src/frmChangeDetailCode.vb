@@ -26,7 +26,10 @@ Partial Friend Class frmChangeDetailCode
         '   - در صورت دسترسي كاربر حق دسترسي او در متغير جاري كالاس اكسس ساز ذخيره مي شود
         '------------------------------------------------------------------------------------
         UserAcR = JMPUB.UserAccess.AccessRight(0, 0, 2001)
-        If UserAcR.IsRead = False Then Exit Sub
+        If UserAcR.IsRead = False Then
+            Me.Close()
+            Exit Sub
+        End If
         '------------------------------------------------------------------------------------
 
         '------------------------------------------------------------------------------------
@@ -45,6 +48,7 @@ Partial Friend Class frmChangeDetailCode
         Dim mLevel As Short
         Dim mstrsql As String
 		mLevel = 1
+		If UserAcR.IsRead = False Then Exit Sub
 		
 		' Both codes go into the query filter and the command text unquoted, so each must pass
 		' IsNumeric after trimming; blank input fails here.
@@ -84,6 +88,7 @@ Partial Friend Class frmChangeDetailCode
         ' Change Globlal Detail
         '------------------------------------------------------------------------------------
 
+        On Error GoTo ErrHandler
         Cursor.Current = Cursors.WaitCursor
         myTrans = Pub1.MyCn.BeginTransaction
         ' mState stays True only while the transaction is open and uncommitted, so ErrHandler
@@ -97,9 +102,9 @@ Partial Friend Class frmChangeDetailCode
             GoTo ErrHandler
         End If
 
-        MsgBox("جايگزيني انجام شد", MsgBoxStyle.Information)
-        mState = False
         myTrans.Commit()
+        mState = False
+        MsgBox("جايگزيني انجام شد", MsgBoxStyle.Information)
 
         Cursor.Current = Cursors.Default
         dvDetailAccount.Dispose()
