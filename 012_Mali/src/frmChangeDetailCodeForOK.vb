@@ -16,7 +16,7 @@ Friend Class frmChangeDetailCodeForOK
 	
 	Private Sub frmChangeDetailCodeForOK_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         UserAcR = JMPUB.UserAccess.AccessRight(JMPUB.Pub1.MyUserCode, JMPUB.Pub1.objConnect.SystemCode, 2001)
-        If UserAcR.IsRead = False Then Exit Sub
+        If UserAcR.IsRead = False Then JMPUB.Message.eMsg(JMPUB.Message.enmMssg.denie, MsgBoxStyle.OkOnly) : Me.Close() : Exit Sub
     End Sub
 	
 	Private Sub replace_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles replace_Renamed.Click
