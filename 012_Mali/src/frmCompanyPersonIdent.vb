@@ -571,9 +571,9 @@ Friend Class frmCompanyPersonIdent
             ' After a save the form is cleared and the next code for the current class is
             ' proposed.
             clearForm()
+            CompanyCode.Text = ""
             cmdMaxDet_Click(cmdMaxDet, New System.EventArgs())
             CompanyCode.Focus()
-            CompanyCode.Text = ""
         End If
     End Sub
 	
@@ -781,7 +781,7 @@ ErrHand:
 					' Str puts a leading space before positive numbers, e.g. " 1046". IsNumeric
 					' still accepts that text.
 					txtLawyerCode.Text = Str(Dsc_Srch.fvpCode)
-					txtLawyerName.Text = Str(Dsc_Srch.fvpDesc)
+					txtLawyerName.Text = Dsc_Srch.fvpDesc
 				End If
 		End Select
 	End Sub
