@@ -92,7 +92,7 @@ Friend Class frmDescSearchForOK
                 If Len(Trim(Description.Text)) > 0 Then
                     ' This removes the first character rather than the one at the caret: "abc"
                     ' becomes "bc".
-                    Description.Text = Strings.Right(Description.Text, Len(Trim(Description.Text)) - 1)
+                    Description.Text = Strings.Right(Description.Text, Len(Description.Text) - 1)
                 End If
         End Select
     End Sub
@@ -154,6 +154,7 @@ Friend Class frmDescSearchForOK
     End Sub
 
     Private Sub dgList_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgList.MouseDoubleClick
+        If AdcHelpSource.Count <= 0 Then Exit Sub
         Dsc_Srch.fvpCode = AdcHelpSource.Current(FieldCode)
         Dsc_Srch.fvpDesc = AdcHelpSource.Current(FieldDesc)
         ' MidWay closes the form as soon as it gets focus, so a double-click both picks the row
