@@ -15,8 +15,9 @@ Friend Class frmDetOverView
         EDocDate.Text = pEDocDate
         AstAccCode.Text = pAstAccCode
         AstAccDesc.Text = pAccDesc
-        ' The grid is filled before ShowDialog, so Load runs after the query.
-        AstAccCode_Valid()
+        ' The grid is filled before ShowDialog only when the user has read access; Load checks it again.
+        UserAcR = JMPUB.UserAccess.AccessRight(Pub1.MyUserCode, 20, JMPUB.Pub1.CHECKAccessLevel.AlloNew)
+        If UserAcR.IsRead = True Then AstAccCode_Valid()
         ShowDialog()
     End Sub
     Private Sub AstAccCode_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AstAccCode.Enter
@@ -122,8 +123,13 @@ Friend Class frmDetOverView
         FQ = FQ & " , " & Str(Val(AstAccCode.Text))
 
         ADTB = JMPUB.SQLLib.SelectX(FQ, Nothing, "", True, 0, 200, False, False, 3600)
-        ' When there are no rows, the totals and the grid keep their earlier contents.
+        ' When there are no rows, the totals and the grid are cleared.
         If ADTB.Rows.Count = 0 Then
+            Me.adcDetailSource.DataSource = ADTB
+            SumDebtPrice.Text = 0
+            SumCredPrice.Text = 0
+            SumRemain.Text = 0
+            RS.Text = "بد"
             JMPUB.Message.Msg("گردش براي اين حساب موجود نيست", MsgBoxStyle.OkOnly)
             AstAccCode.Focus()
             Exit Sub
