@@ -23,9 +23,10 @@ Friend Class frmDocArticle
         Dim strSQL As String
         Dim i As Integer
 
-        ' The table is emptied first, so the grid's rows become the whole stored list; a negative
-        ' result stops before any insert.
-        If ExecuteX("DELETE FROM A_ArticleIdent") < 0 Then Exit Sub
+        ' The table is emptied first, so the grid's rows become the whole stored list; the delete and
+        ' the inserts share one transaction, so a failure rolls them all back.
+        Dim Tr As SqlClient.SqlTransaction = JMPUB.Pub1.MyCn.BeginTransaction
+        If ExecuteX("DELETE FROM A_ArticleIdent") < 0 Then Tr.Rollback() : Exit Sub
 
         For i = 1 To dgArticle.Rows - 1
             If Trim(dgArticle.Item(i, 0)) = "" Then
@@ -36,10 +37,12 @@ Friend Class frmDocArticle
                 If ExecuteX(strSQL) < 0 Then GoTo err_trans
             End If
         Next i
+        Tr.Commit()
 
         Exit Sub
 
 err_trans:
+        Tr.Rollback()
         MsgBox("ثبت نشد")
 
     End Sub
