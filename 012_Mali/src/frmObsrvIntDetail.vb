@@ -23,7 +23,7 @@ Friend Class frmObsrvIntDetail
     ''' به این معنی که وقتی فرم در DialogBoX باز بشه
     ''' </summary>
     ''' <remarks></remarks>
-    Public DocType As Short
+    Public DocType As Short = -1
 
     Dim UserAcR As Pub1.typAccess
     Dim ExitForm As Boolean
@@ -186,8 +186,8 @@ Friend Class frmObsrvIntDetail
         MySearch = MySearch & Replace(FinancYear.Text, "'", "''") & "' , "
         MySearch = MySearch & Str(SDate) & " , " & Str(EDate) & " , "
         MySearch = MySearch & Str(DocType) & " , '" & DateConvert.NtoD(SDate) & "', "
-        MySearch = MySearch & Str(txtFcost.Text) & " , "
-        MySearch = MySearch & Str(txtTcost.Text)
+        MySearch = MySearch & Str(Val(txtFcost.Text)) & " , "
+        MySearch = MySearch & Str(Val(txtTcost.Text))
         adcIntDetail = SQLLib.SelectX(MySearch)
         Debug.Print(MySearch)
         ' With no rows, the previous grid, totals and Remain stay as they were.
@@ -330,8 +330,8 @@ Friend Class frmObsrvIntDetail
         AstAccIdent_Open = False
         DetailAccIdent_Open = False
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        ' This runs after outcall has set DocType, and cmdShowDoc reads it later.
-        DocType = -1
+        ' DocType starts as -1 at its declaration; outcall may set it before this runs, and
+        ' cmdShowDoc reads it later.
     End Sub
 
     Private Sub frmObsrvIntDetail_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
