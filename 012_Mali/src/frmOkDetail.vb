@@ -76,7 +76,7 @@ Friend Class frmOkDetail
             s = "update a_detailaccident set okflag=" & IIf(fgList.get_TextMatrix(e.Row, 6) = False, 0, 1) & "where detailacccode=" & fgList.get_TextMatrix(e.Row, 1)
             JMPUB.SQLLib.ExecuteX( _
                                         s, False, 200, False _
-                                        , True, 0, Nothing)
+                                        , True, 0, MyTr)
             MyTr.Commit()
             Exit Sub
 Err_Renamed:
@@ -111,11 +111,11 @@ Err_Renamed:
 		changdetail.okdetail = Me
 		search.okdetail = Me
 		JMPUB.Tools.CFP(Me)
-		DataCombo1.SelectedValue = CStr(1)
 		OkFlag(2).Checked = True
 		If 1 = 1 Then
             Me.DataCombo1.DataSource = JMPUB.SQLLib.UseX("a_detailclass", "", Nothing, "", 0, 200, False, 3600)
 		End If
+		DataCombo1.SelectedValue = 1
 	End Sub
 
     Private Sub Toolbar1_ButtonClick(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles _Toolbar1_Button4.Click, _Toolbar1_Button3.Click, _Toolbar1_Button2.Click, _Toolbar1_Button1.Click
