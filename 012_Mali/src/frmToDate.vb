@@ -47,7 +47,7 @@ Partial Friend Class frmToDate
 		Dim s As Object = JMPUB.DateConvert.DtoN(ToDate.Text)
 		' A negative result from DtoN marks an invalid date.
 		If s < 0 Then
-            JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+            JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", MsgBoxStyle.Critical)
 			ToDate.Focus()
 			Exit Sub
 		Else
