@@ -188,9 +188,9 @@ ErrHandler:
             JMPUB.Message.eMsg(enmMssg.AccessDenied, MsgBoxStyle.OkOnly)
             Exit Sub
         End If
+        cmdsave.Enabled = False
+        cmdsave.Enabled = False
         save()
-        cmdsave.Enabled = False
-        cmdsave.Enabled = False
     End Sub
     Private Sub cmdshowtot_Click(eventSender As System.Object, eventArgs As System.EventArgs) Handles cmdshowtot.Click
         If fgList.Rows < 2 Then Exit Sub
@@ -221,6 +221,7 @@ ErrHandler:
         If FQr.Rows.Count = 0 Then
             MsgBox("سند موقت وجود ندارد")
             ExitForm = True
+            Me.Close()
             Exit Sub
         End If
         StartDate.Text = NtoD(CInt(FQr.Rows(0).Item("docdate")))
@@ -228,7 +229,7 @@ ErrHandler:
         Dim Cnt As DataTable = SQLLib.SelectX("SELECT   AD.FinancYear , MAX(  ALDOCNO  )  AS AlDocNo, MAX( TotalDocNo ) AS TotalDocNo  FROM A_AccDocuments AS AD  WHERE  FinancYear = " & FinancYear.Text & "  AND ALDocNo >  0 GROUP BY FinancYear ", Nothing, "", True, 0, 200, False, False, 3600)
         If Cnt.Rows.Count > 0 Then
             ' The next total number is the year's highest TotalDocNo plus one.
-            totalno.Text = CStr(IIf(IsDBNull(Cnt.Rows(0).Item("TotalDocNo")), 0, Cnt.Rows(0).Item("TotalDocNo") + 1))
+            totalno.Text = CStr(If(IsDBNull(Cnt.Rows(0).Item("TotalDocNo")), 1, Cnt.Rows(0).Item("TotalDocNo") + 1))
             MaxAlDocNo = CInt(IIf(IsDBNull(Cnt.Rows(0).Item("AlDocNo")), 0, Cnt.Rows(0).Item("AlDocNo")))
         Else
             totalno.Text = CStr(1)
@@ -239,7 +240,7 @@ ErrHandler:
         FistFLoad = True
         Me.Cursor = Cursors.Default
         If ExitForm Then
-
+            Me.Close()
         End If
     End Sub
     Private Sub End_Date_Enter(eventSender As Object, eventArgs As System.EventArgs) Handles End_Date.Enter
