@@ -64,8 +64,8 @@ Friend Class frmTotalDocBack
 		Dim tRSTmp As DataTable
 		Dim Post As String
 		Dim Mssg As MsgBoxStyle
-		' Any runtime error jumps to cmdBack_End, which only restores the cursor and shows no
-		' message.
+		' Any runtime error jumps to cmdBack_Err, which shows the error message and then restores
+		' the cursor.
 		On Error GoTo cmdBack_Err
 		
 		cmdBack.Cursor = Cursors.WaitCursor
@@ -106,7 +106,7 @@ Friend Class frmTotalDocBack
 		
 		Debug.Print(Strsql)
 		
-		If SQLLib.ExecuteX(Strsql) >= 0 Then
+		If SQLLib.ExecuteX(Strsql, True) >= 0 Then
 			cmdBack.Cursor = Cursors.Default
 			Msg(".برگشت دفاتر با موفقيت انجام شد")
 		End If
@@ -124,7 +124,8 @@ Friend Class frmTotalDocBack
 		If tRSDoc.Rows.Count = 0 Then
 			MsgBox("سند دائم وجود ندارد", MsgBoxStyle.Critical, "هشدار")
 			UnLoadForm = True
-			Exit Sub
+			Me.Close()
+			GoTo cmdBack_End
 		End If
 		
 		tRSTmp.Dispose()
@@ -140,6 +141,7 @@ cmdBack_End:
 		Exit Sub
 		
 cmdBack_Err: 
+		MsgBox(Err.Description, MsgBoxStyle.Critical, "هشدار")
 		Resume cmdBack_End
 	End Sub
 	
