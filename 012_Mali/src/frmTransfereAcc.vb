@@ -591,6 +591,7 @@ LocalErr:
 	Private Sub frmTransfereAcc_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		If dbTarg.State = ConnectionState.Open Then dbTarg.Close()
 		dbTarg = Nothing
+		If NMyCn.State <> ConnectionState.Closed Then NMyCn.Close()
 	End Sub
 	
 	Private Sub optRecive_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optRecive.CheckedChanged
@@ -649,13 +650,13 @@ LocalErr:
     Sub Complite_fglist()
         On Error GoTo LocalErr
         Dim ExecErrBool As Boolean
+        Dim dr As SqlClient.SqlDataReader = Nothing
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 
         With fglist
             Dim i As Integer
             Dim s1 As String
             Dim s2 As Short
-            Dim dr As SqlClient.SqlDataReader
             Dim cmdSel As SqlClient.SqlCommand
             Dim tmpVar As Object
 
@@ -694,7 +695,7 @@ LocalErr:
                     End If
                     .TextMatrix(i, DecError) = NullCheck(dr("Desc"), "")
                     dr.Close()
-                    .TextMatrix(i, Selection) = "0"
+                    If tmpVar <> 1 Then .TextMatrix(i, Selection) = "0"
 
                 End If
             Next i
@@ -704,6 +705,7 @@ LocalErr:
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Exit Sub
 LocalErr:
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         Dim err_no As Short
 
         Dim e As ErrObject
