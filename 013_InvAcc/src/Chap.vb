@@ -68,7 +68,7 @@ Friend Class frmCHAP
         Dim Col_Loop As Integer
         With flxReports
             ' Rows start at 1 because row 0 is the header.
-            If Trim(.get_TextMatrix(eventArgs.Row, clRow)) = "-1" Then
+            If Trim(.get_TextMatrix(eventArgs.Row, clSelected)) = "-1" Then
                 For Col_Loop = 1 To .Rows - 1
                     If Col_Loop <> eventArgs.Row Then .set_TextMatrix(Col_Loop, clSelected, "0")
                 Next
