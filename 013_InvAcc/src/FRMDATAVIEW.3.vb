@@ -43,13 +43,13 @@ Partial Friend Class frmDataView
 
                 Dim Cl As DevExpress.XtraGrid.Columns.GridColumn = C.Column
                 If Cl.FieldName.Equals("TotaldocNo") Or Cl.FieldName.Equals("DocDesc") Or Cl.FieldName.Equals("AlDocNo") Or Cl.FieldName.Equals("AutoFlag") Or Cl.FieldName.Equals("SystemCode") Or Cl.FieldName.Equals("UserCode") Or Cl.FieldName.Equals("InsertDate") Or Cl.FieldName.Equals("DocStatus") Or Cl.FieldName.Equals("DocOpCode") Or Cl.FieldName.Equals("OKUserCode") Then
-                    SqlStrAccUpdate = SqlStrAccUpdate + Cl.FieldName + " =" + IIf(Cl.ColumnType.Name = "String", "'", "") + C.ToString + IIf(Cl.ColumnType.Name = "String", "'", "") + " , "
+                    SqlStrAccUpdate = SqlStrAccUpdate + Cl.FieldName + " =" + IIf(Cl.ColumnType.Name = "String", "'", "") + EqGrid.GetListSourceRowCellValue(C.RowHandle, C.Column).ToString.Replace("'", "''") + IIf(Cl.ColumnType.Name = "String", "'", "") + " , "
                 ElseIf Cl.FieldName.Equals("StrDocDate") Then
                     SqlStrAccUpdate = SqlStrAccUpdate + Cl.FieldName + " ='" + EqGrid.GetListSourceRowCellValue(C.RowHandle, C.Column) + "' , DocDate=" + JMPUB.DateConvert.DtoN(EqGrid.GetListSourceRowCellValue(C.RowHandle, C.Column).ToString).ToString + " , "
                 ElseIf Cl.FieldName <> "DocStatusName" And Cl.FieldName <> "SysDesc" And Cl.FieldName <> "UserName" And Cl.FieldName <> "OKUserName" _
                     And Cl.FieldName <> "BDocDesc" And Cl.FieldName <> "TotalAccDesc" And Cl.FieldName <> "AstAccDesc" _
                     And Cl.FieldName <> "DetailAccDesc2" And Cl.FieldName <> "DetailAccDesc1" And Cl.FieldName <> "DetailAccDesc3" Then
-                    SqlStrItemsUpdate = SqlStrItemsUpdate + Cl.FieldName + " =" + IIf(Cl.ColumnType.Name = "String", "'", "") + EqGrid.GetListSourceRowCellValue(C.RowHandle, C.Column).ToString + IIf(Cl.ColumnType.Name = "String", "'", "") + " , "
+                    SqlStrItemsUpdate = SqlStrItemsUpdate + Cl.FieldName + " =" + IIf(Cl.ColumnType.Name = "String", "'", "") + EqGrid.GetListSourceRowCellValue(C.RowHandle, C.Column).ToString.Replace("'", "''") + IIf(Cl.ColumnType.Name = "String", "'", "") + " , "
                 End If
                 Cl = Nothing
             End If
