@@ -126,7 +126,7 @@ Friend Class frmAmountUpdate
                                 End If
                             Next Row
                         End If
-                        Call cmbAction_Click(cmbAction.Item(0), New System.EventArgs())
+                        Call cmbAction_Click(cmbAction.Item(1), New System.EventArgs())
                     End If
                 Case 3 ' Exit
                     Me.Close()
@@ -207,7 +207,12 @@ CmdErr:
     End Sub
 
     Private Sub flxDetail_KeyPressEdit(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles flxDetail.KeyPressEdit
-        Call Tools.PrgKeyPress(AscW(eventArgs.KeyChar), mduRS.KeyMode.Numeric)
+        Dim KeyAscii As Short = CShort(AscW(eventArgs.KeyChar))
+        Call Tools.PrgKeyPress(KeyAscii, mduRS.KeyMode.Numeric)
+        eventArgs.KeyChar = ChrW(KeyAscii)
+        If KeyAscii = 0 Then
+            eventArgs.Handled = True
+        End If
     End Sub
 
     ''' <summary>
