@@ -115,9 +115,13 @@ Friend Class frmGRDBLoadFrom
         Dim _sql As String
         _sql = String.Format("SELECT GB.RDBaseNo FROM GRDBHeader GB WHERE GB.TypeNo={0} and GB.FinancYear='{1}'", CmbHadafTypeNo.SelectedValue, _FinancYear)
         Dim MyDt As DataTable = SelectX(_sql, Nothing, "", True, 0, 200, False, False, 3600)
-        ' If no rows come back, CmbRDBaseNoH keeps whatever list it had before.
+        ' If no rows come back, CmbRDBaseNoH is cleared so no earlier base number remains.
         If MyDt.Rows.Count > 0 Then
             CmbRDBaseNoH.DataSource = MyDt
+        Else
+            CmbRDBaseNoH.DataSource = Nothing
+            CmbRDBaseNoH.Items.Clear()
+            CmbRDBaseNoH.Text = ""
         End If
 
     End Sub
@@ -141,7 +145,7 @@ Friend Class frmGRDBLoadFrom
             ' Setting DataSource and SelectedIndex raises SelectedValueChanged. That runs
             ' HadafNoFill and reloads the base numbers for the chosen type.
             CmbHadafTypeNo.DataSource = MyDt
-            CmbHadafTypeNo.SelectedIndex = 1
+            CmbHadafTypeNo.SelectedIndex = 0
         End If
 
     End Sub
@@ -204,6 +208,9 @@ Friend Class frmGRDBLoadFrom
 
         Exit Sub
 ErrHandl:
+        fgList.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
+        Me.Cursor = Cursors.Default
+        CmdRet.Enabled = True
         MsgBox(Err.Description)
     End Sub
 
@@ -327,7 +334,7 @@ ErrHandl:
         Dim dlgfile As New SaveFileDialog()
         Dim filename As String = ""
 
-        On Error Resume Next
+        On Error GoTo ErrHandl
         dlgfile.Filter = "Excel files (*.xlsx)|*.xlsx"
         dlgfile.Title = "ذخیره فایل اکسل"
         dlgfile.DefaultExt = "xlsx"
@@ -376,17 +383,17 @@ ErrHandl:
             fgList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, e.Row, 1, e.Row, fgList.Cols - 1) = System.Drawing.Color.Bisque
 
         Else
-            ' A zero or negative amount unticks the row. Only the amount cell is reset to white.
+            ' A zero or negative amount unticks the row. The whole row is reset to white.
             fgList(e.Row, 1) = False
-            fgList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, e.Row, 6, e.Row, 6) = System.Drawing.Color.White
+            fgList.Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, e.Row, 1, e.Row, fgList.Cols - 1) = System.Drawing.Color.White
         End If
     End Sub
 
 
     Private Sub CmdOk_Click(sender As Object, e As EventArgs) Handles CmdOk.Click
-        ' Rows are appended from the caller grid's current bottom row down. Each copied row adds
+        ' Rows are appended from the caller grid's last row down. Each copied row adds
         ' one row to _VSF, so the next pick lands below it.
-        Dim curRow = _VSF.BottomRow
+        Dim curRow = _VSF.Rows - 1
         For iRowCnt = 1 To fgList.Rows - 1
             ' A row is copied only if it is ticked and its amount cell is non-empty and greater
             ' than zero. A ticked row with a zero amount is skipped.
