@@ -42,9 +42,9 @@ Partial Public Class frmGoodInOut
         End If
 
         ' A RecCount of 0 means there is no item limit. Rows - 1 leaves out the header row, and a
-        ' blank last row is still counted here because it is removed only below. Example: with
-        ' RecCount 10, a grid of 12 rows holds 11 items and is rejected.
-        If rsCurRecDlvType.Rows(0)("RecCount") > 0 And vsfGoodList.Rows - 1 > rsCurRecDlvType.Rows(0)("RecCount") Then
+        ' blank last row is left out of the count as well, although it is removed only below. Example: with
+        ' RecCount 10, a grid of 12 rows with no blank last row holds 11 items and is rejected.
+        If rsCurRecDlvType.Rows(0)("RecCount") > 0 And vsfGoodList.Rows - 1 - If(vsfGoodList.TextMatrix(vsfGoodList.Rows - 1, 5) = "", 1, 0) > rsCurRecDlvType.Rows(0)("RecCount") Then
             MsgBox("تعداد  بيشينه   اقلام نمي تواند از " & rsCurRecDlvType.Rows(0)("RecCount") & "بيشتر باشد")
             cmdSave.Enabled = True
             Exit Sub
