@@ -150,6 +150,9 @@ Friend Class frmMakeMaliatKSDisk
 
 RRR:
         labeldelay.Visible = False
+        m_SaveKharid.Enabled = True
+        m_SaveForosh.Enabled = True
+        m_SaveEmtenae.Enabled = True
         ' In the VB runtime, error 70 is Permission denied and 53 is File not found. Both are
         ' typical when ttms.mdb is locked or missing.
         If Err.Number = 70 Or Err.Number = 53 Then
@@ -288,14 +291,14 @@ RRR:
                 dr.Delete()
             Next
             ' With two or more existing rows, a later delete affects zero rows, and Update raises
-            ' DBConcurrencyException for that. Resuming lets the copy carry on. The setting stays
-            ' in force for the rest of the method, so later insert errors do not reach the caller
-            ' either. When the table starts empty this line never runs, and errors reach the
-            ' caller's RRR handler.
+            ' DBConcurrencyException for that. Resuming lets the copy carry on. The setting is
+            ' turned off again after the deletes, so insert errors reach the caller's RRR handler
+            ' whether or not the table started empty.
             On Error Resume Next
             sysAdapter.Update(rs86)
             ' Dropping the deleted rows here means the next Update sends only the new inserts.
             rs86.AcceptChanges()
+            On Error GoTo 0
         End If
         For Each rs As DataRow In rsM.Rows 'loop item
             ProgressBar1.Value = cnt1
@@ -306,9 +309,14 @@ RRR:
                 ' Target columns with no same-named source column keep their default value, and
                 ' source-only columns are ignored.
                 If rs.Table.Columns.IndexOf(dc.Caption) >= 0 Then
-                    ' Nulls become empty strings and every value is trimmed and passed as text.
-                    ' The target column's type does the conversion.
-                    smp(dc.Caption) = Trim(Tools.NullCheck(rs(dc.Caption), ""))
+                    ' Nulls become empty strings for text columns and stay null for other columns.
+                    ' Every other value is trimmed and passed as text; the target column's type
+                    ' does the conversion.
+                    If IsDBNull(rs(dc.Caption)) AndAlso dc.DataType IsNot GetType(String) Then
+                        smp(dc.Caption) = DBNull.Value
+                    Else
+                        smp(dc.Caption) = Trim(Tools.NullCheck(rs(dc.Caption), ""))
+                    End If
                 End If
             Next
             rs86.Rows.Add(smp)
@@ -376,6 +384,7 @@ RRR:
             On Error Resume Next
             sysAdapter.Update(rs86)
             rs86.AcceptChanges()
+            On Error GoTo 0
         End If
         For Each rs As DataRow In rsM.Rows 'loop item
             ProgressBar2.Value = cnt1
@@ -383,7 +392,11 @@ RRR:
 
             For Each dc As DataColumn In rs86.Columns
                 If rs.Table.Columns.IndexOf(dc.Caption) >= 0 Then
-                    smp(dc.Caption) = Trim(Tools.NullCheck(rs(dc.Caption), ""))
+                    If IsDBNull(rs(dc.Caption)) AndAlso dc.DataType IsNot GetType(String) Then
+                        smp(dc.Caption) = DBNull.Value
+                    Else
+                        smp(dc.Caption) = Trim(Tools.NullCheck(rs(dc.Caption), ""))
+                    End If
                 End If
             Next
             rs86.Rows.Add(smp)
@@ -525,7 +538,7 @@ RRR:
 RRR:
         labeldelay.Visible = False
 
-        ' Here the specific message is followed by the generic one, and the buttons are re-enabled
+        ' Here the specific message replaces the generic one, and the buttons are re-enabled
         ' in both cases.
         If Err.Number = 70 Or Err.Number = 53 Then
             MsgBox(Err.Description & _
@@ -545,7 +558,7 @@ RRR:
         ProgressBar3.Visible = False
 
         Me.Cursor = Cursors.Default
-        MsgBox(Err.Number & "  " & Err.Description)
+        If Err.Number <> 0 Then MsgBox(Err.Number & "  " & Err.Description)
         Err.Clear()
     End Sub
 
@@ -649,6 +662,9 @@ RRR:
         Exit Sub
 RRR:
         labeldelay.Visible = False
+        m_SaveKharid.Enabled = True
+        m_SaveForosh.Enabled = True
+        m_SaveEmtenae.Enabled = True
 
         If Err.Number = 70 Or Err.Number = 53 Then
             MsgBox(Err.Description & _
@@ -724,6 +740,7 @@ RRR:
             On Error Resume Next
             sysAdapter.Update(rs86)
             rs86.AcceptChanges()
+            On Error GoTo 0
         End If
         For Each rs As DataRow In rsM.Rows 'loop item
             ProgressBar3.Value = cnt1
@@ -731,7 +748,11 @@ RRR:
 
             For Each dc As DataColumn In rs86.Columns
                 If rs.Table.Columns.IndexOf(dc.Caption) >= 0 Then
-                    smp(dc.Caption) = Trim(Tools.NullCheck(rs(dc.Caption), ""))
+                    If IsDBNull(rs(dc.Caption)) AndAlso dc.DataType IsNot GetType(String) Then
+                        smp(dc.Caption) = DBNull.Value
+                    Else
+                        smp(dc.Caption) = Trim(Tools.NullCheck(rs(dc.Caption), ""))
+                    End If
                 End If
             Next
             rs86.Rows.Add(smp)
