@@ -97,7 +97,7 @@ Module ToIranSys
 
                 Case "پ", "چ", "گ", "آ", "أ", "إ", "ئ", "ا", "ب", "ت", "ث", "ج", "ح", "خ", "س", "ش", "ص", "ض", "ع", "غ", "ف", "ق", "ك", "ل", "م", "ن", "ه", "ي"
                     ' When this letter is an alef form right after the letter VerifyLA checks
-                    ' (code unit 225), no code is appended. LA rewrites the character already
+                    ' (lam), no code is appended. LA rewrites the character already
                     ' emitted for that letter into the combined glyph instead.
                     If VerifyLA(str02, str01) = True Then
                         strI = LA(strI, str02, str01, str03)
@@ -141,7 +141,7 @@ Module ToIranSys
 
                     strI &= ChrW(Code)
                 Case Else
-                    rows = dt_code.Select("cCharacter='" & str02 & "'")
+                    rows = dt_code.Select("cCharacter='" & Replace(str02, "'", "''") & "'")
                     DR = rows(0)
                     Code = CInt(DR("nIranSysCode"))
                     strI &= ChrW(Code)
@@ -292,10 +292,12 @@ Module ToIranSys
                     Dim WhereClause As String = "P_vwtblcode"
                     Dim OrderClause As String = "ccharacter='" & Replace(str02, "'", "''") & "'"
                     Dim dt_code As DataTable = sqllib.UseX(WhereClause, OrderClause, Nothing, "", 0, 200, False, 3600)
-                    ' A null code maps to 32, a space. If no row matches, Code keeps the previous
-                    ' character's value, or 0 for the first character.
+                    ' A null code maps to 32, a space. If no row matches, the character also maps
+                    ' to 32.
                     If dt_code.Rows.Count > 0 Then
                         Code = CInt(IIf(IsDBNull(dt_code.Rows(0).Item("nIranSysCode")), 32, dt_code.Rows(0).Item("nIranSysCode")))
+                    Else
+                        Code = 32
                     End If
                     strI &= ChrW(Code)
 
@@ -329,9 +331,9 @@ Module ToIranSys
             JoinsPrevious = False
         ElseIf AscW(str01) = 230 Then
             Return False
-        ElseIf AscW(str01) = 198 Then
+        ElseIf str01 = "ئ" Then
             Return True
-        ElseIf AscW(str01) = 225 Then
+        ElseIf str01 = "ل" Then
             Return True
         ElseIf AscW(str01) = 193 Then
             Return False
@@ -392,19 +394,19 @@ Module ToIranSys
     End Function
 
     ''' <summary>
-    ''' True only when s1 is code unit 194, 195, 197 or 199 and s2 is 225. An empty argument gives
+    ''' True only when s1 is an alef form (آ, أ, إ or ا) and s2 is lam (ل). An empty argument gives
     ''' False.
     ''' </summary>
     Public Function VerifyLA(ByRef s1 As String, ByRef s2 As String) As Boolean
         If s1 = "" Or s2 = "" Then
             VerifyLA = False
-        ElseIf (AscW(s1) = 194) And (AscW(s2) = 225) Then
+        ElseIf (s1 = "آ") And (s2 = "ل") Then
             VerifyLA = True
-        ElseIf (AscW(s1) = 195) And (AscW(s2) = 225) Then
+        ElseIf (s1 = "أ") And (s2 = "ل") Then
             VerifyLA = True
-        ElseIf (AscW(s1) = 197) And (AscW(s2) = 225) Then
+        ElseIf (s1 = "إ") And (s2 = "ل") Then
             VerifyLA = True
-        ElseIf (AscW(s1) = 199) And (AscW(s2) = 225) Then
+        ElseIf (s1 = "ا") And (s2 = "ل") Then
             VerifyLA = True
         Else
             VerifyLA = False
