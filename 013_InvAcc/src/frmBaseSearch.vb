@@ -119,8 +119,8 @@ Friend Class frmBaseSearch
         dgList.ColumnCollection.Item(6).Caption = "تاریخ"
         dgList.ColumnCollection.Item(7).Caption = "تفضیل 1"
         dgList.ColumnCollection.Item(8).Caption = "شرح تفضیل 1"
-        dgList.ColumnCollection.Item(7).Caption = "تفضیل 2"
-        dgList.ColumnCollection.Item(8).Caption = "2 شرح تفضیل"
+        dgList.ColumnCollection.Item(9).Caption = "تفضیل 2"
+        dgList.ColumnCollection.Item(10).Caption = "2 شرح تفضیل"
         dgList.ColumnCollection.Item(12).Caption = "کالا"
         dgList.ColumnCollection.Item(13).Caption = "سال سری ساخت"
         dgList.ColumnCollection.Item(14).Caption = "سری ساخت"
@@ -599,7 +599,7 @@ Friend Class frmBaseSearch
                         mOutList.TextMatrix(OutRw, 1) = mOutList.TextMatrix(OutRw - 1, 1)
                         mOutList.TextMatrix(OutRw, 2) = mOutList.TextMatrix(OutRw - 1, 2)
                         mOutList.Row = OutRw
-                        mOutList.TextMatrix(1, 3) = adcHelp.BindingSource.Current("BaseNo")
+                        mOutList.TextMatrix(OutRw, 3) = adcHelp.BindingSource.Current("BaseNo")
                         mOutList.FinishEditing()
                     End If
                 End If
