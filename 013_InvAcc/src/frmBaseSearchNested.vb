@@ -152,9 +152,9 @@ Partial Friend Class frmBaseSearchNested
         det2Code = Trim(fgList.get_TextMatrix(1, clDetailCode2))
         For i = 1 To fgList.Rows - 1
             If (allowDifferentDet1 = False) And (fgList.get_TextMatrix(i, clDetailCode1) <> det1Code) Then
-                fgList.set_Cell(CellPropertySettings.flexcpTextStyle, i, clFlag, i, clFlag, CellCheckedSettings.flexUnchecked)
+                fgList(i, clFlag) = False
             ElseIf (allowDifferentDet2 = False) And (fgList.get_TextMatrix(i, clDetailCode2) <> det2Code) Then
-                fgList.set_Cell(CellPropertySettings.flexcpTextStyle, i, clFlag, i, clFlag, CellCheckedSettings.flexUnchecked)
+                fgList(i, clFlag) = False
             End If
         Next i
     End Sub
@@ -915,7 +915,7 @@ Partial Friend Class frmBaseSearchNested
                                         .set_TextMatrix(x, 2, fgList.get_TextMatrix(i, clBaseYear))
                                         .set_TextMatrix(x, 3, fgList.get_TextMatrix(i, clBaseNo))
                                         .set_TextMatrix(x, 4, fgList.get_TextMatrix(i, clItemRow))
-                                        .set_TextMatrix(x, 5, fgList.get_TextMatrix(i, clGoodName))
+                                        .set_TextMatrix(x, 5, fgList.get_TextMatrix(i, clGoodCode))
                                         .set_TextMatrix(x, 6, fgList.get_TextMatrix(i, clGoodName))
                                         .set_TextMatrix(x, 7, fgList.get_TextMatrix(i, clSecondAmount))
                                         .set_TextMatrix(x, 8, fgList.get_TextMatrix(i, clSecondUnit))
@@ -1053,9 +1053,9 @@ Partial Friend Class frmBaseSearchNested
                         .set_TextMatrix(x, 1, .get_TextMatrix(x - 1, 1))
                         .set_TextMatrix(x, 2, .get_TextMatrix(x - 1, 2))
                         .Row = x
-                        .Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
 
                     End If
+                    .Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
                 End With
 
             End If
