@@ -241,7 +241,7 @@ Partial Class frmBatchUpdate
         Me.RadBatchSel.Properties.Appearance.Options.UseFont = True
         Me.RadBatchSel.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.Office2003
         Me.RadBatchSel.Properties.Columns = 1
-        Me.RadBatchSel.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "سری های گردش دار"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "تمام سری های تعریف شده")})
+        Me.RadBatchSel.Properties.Items.AddRange(New DevExpress.XtraEditors.Controls.RadioGroupItem() {New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(1, Byte), "سری های گردش دار"), New DevExpress.XtraEditors.Controls.RadioGroupItem(CType(2, Byte), "تمام سری های تعریف شده")})
         Me.RadBatchSel.Properties.ItemsLayout = DevExpress.XtraEditors.RadioGroupItemsLayout.Column
         Me.RadBatchSel.Size = New System.Drawing.Size(131, 41)
         Me.RadBatchSel.TabIndex = 7
