@@ -65,6 +65,7 @@ Partial Friend Class frmBatchUpdate
         Dim Index As Short = cmdAction.GetIndex(eventSender)
         Dim MyMsg As String
         Cursor = Cursors.WaitCursor
+        Try
         Select Case Index
             Case 0
                 Me.Close()
@@ -131,6 +132,9 @@ Partial Friend Class frmBatchUpdate
                     mseTDate.Text)
                 End If
         End Select
+        Finally
+            Cursor = Cursors.Default
+        End Try
 
     End Sub
 
@@ -196,7 +200,7 @@ Partial Friend Class frmBatchUpdate
                 Dim Temp As Double = VB.Trim(.TextMatrix(eventArgs.Row, 11))
                 ' Moves the amount from the old batch's balance row to the new one. Direction is 1
                 ' for receipt rows and 2 otherwise.
-                ChangeAmount(i, o, Temp, VB.IIf(VB.Trim(.TextMatrix(eventArgs.Row, 0) = "رسيد"), 1, 2))
+                ChangeAmount(i, o, Temp, VB.IIf(VB.Trim(.TextMatrix(eventArgs.Row, 0)) = "رسيد", 1, 2))
                 ' Temp is reused here to pass the edited row index.
                 Temp = eventArgs.Row
                 ProduceJob(Temp)
