@@ -239,11 +239,12 @@ ExitHandler:
     Private Sub txtInvCode_Validating(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles txtInvCode.Validating
         Dim Cancel As Boolean = eventArgs.Cancel
         ' An inventory code not found in the list leaves SelectedIndex at -1, and the text box is
-        ' cleared.
-        dcmInvCode.SelectedValue = Trim(txtInvCode.Text)
+        ' cleared. A typed code keeps the focus once; the emptied box may be left.
+        Dim Typed As String = Trim(txtInvCode.Text)
+        dcmInvCode.SelectedValue = Typed
         If dcmInvCode.SelectedIndex = -1 Then
             txtInvCode.Text = ""
-            eventArgs.Cancel = True
+            Cancel = (Typed <> "")
         Else
         End If
         eventArgs.Cancel = Cancel
@@ -386,8 +387,9 @@ ErrHandler:
         SQLLib.PushErr("CmdSave: Unknown Error! ", I)
 ExitHandler:
         QueryErrors()
-        ' The error path also restores the cursor set at the start.
+        ' The error path also restores the cursor and the grid redraw set at the start.
         Me.Cursor = Cursors.Default
+        flxGoodList.Redraw = RedrawSettings.flexRDDirect
     End Sub
 
     ''' <summary>
