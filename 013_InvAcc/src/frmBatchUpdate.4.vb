@@ -178,9 +178,6 @@ ReportFailed:
                         .TextMatrix(.Row, 8) = GBatchNo
                         .TextMatrix(.Row, 9) = GBatchYear
 
-                        GLayer = flxGoodList.Row
-                        ProduceJob(GLayer)
-
                         NEWBaddid = Trim(.TextMatrix(.Row, 8))
                         newBadd = Trim(.TextMatrix(.Row, 9))
                         ' Column 3 is the value matched against column 0, the inventory code, of
@@ -197,6 +194,8 @@ ReportFailed:
                             GoodCop = IIf(Trim(.TextMatrix(.Row, 0) = "رسيد"), 1, 2)
                             ChangeAmount(rw0, rw1, GLayer, GoodCop)
                         End If
+                        GLayer = flxGoodList.Row
+                        ProduceJob(GLayer)
                    End If
                 Next
 
@@ -214,9 +213,6 @@ ReportFailed:
                         .TextMatrix(.Row, 8) = GBatchNo
                         .TextMatrix(.Row, 9) = GBatchYear
 
-                        GLayer = flxGoodList.Row
-                        ProduceJob(GLayer)
-
                         NEWBaddid = Trim(.TextMatrix(.Row, 8))
                         newBadd = Trim(.TextMatrix(.Row, 9))
                         GoodYear = Trim(.TextMatrix(.Row, 3))
@@ -230,6 +226,8 @@ ReportFailed:
                             GoodCop = IIf(Trim(.TextMatrix(.Row, 0) = "رسيد"), 1, 2)
                             ChangeAmount(rw0, rw1, GLayer, GoodCop)
                         End If
+                        GLayer = flxGoodList.Row
+                        ProduceJob(GLayer)
                     End If
                 Next
 
@@ -302,10 +300,10 @@ ReportFailed:
 
                     If SQLLib.ExecuteX(CmnCmd, False, 200, False, True, ErrLevel, Trn) < 0 Then GoTo SaveFailed
 
-                    ' The document procedure runs once for each run of equal column-15 values, so
-                    ' rows of one document need to be next to each other. Row 1 is compared with
-                    ' the header row.
-                    If .ValueMatrix(_FRow_, 15) <> .ValueMatrix(_FRow_ - 1, 15) Then
+                    ' The document procedure runs once for each run of edited rows with equal
+                    ' column-15 values, so rows of one document need to be next to each other. Row
+                    ' 1 is compared with the header row.
+                    If .ValueMatrix(_FRow_, 15) <> .ValueMatrix(_FRow_ - 1, 15) OrElse flxGoodList.GetCellStyleDisplay(_FRow_ - 1, 9).BackColor <> Color.Yellow Then
 
                         CmnCmd = "dbo.INA_RenewInvDocuments @idRD = " & .TextMatrix(_FRow_, 15)
 
@@ -332,7 +330,7 @@ SaveFailed:
         PostData = False
         ' stError stays True until every statement has run. The rollback applies only to failures
         ' up to that point.
-        If stError Then
+        If stError AndAlso Trn IsNot Nothing Then
             stError = True
             Trn.Rollback()
         End If
@@ -354,7 +352,7 @@ SaveFailed:
                     ' With column 8 edited, this gives the year of the first row with that batch
                     ' number. A row matching both number and year wins.
                     Case 8
-                        If .ValueMatrix(Row_, 2) = BatchNo_ Then
+                        If Trim(.TextMatrix(Row_, 2)) = BatchNo_ Then
                             If BatchDepend_ = "-99999" Then
                                 BatchDepend_ = Trim(.TextMatrix(Row_, 1))
                             End If
