@@ -59,7 +59,7 @@ Partial Class frmBucketDoc
         Me.Location = New System.Drawing.Point(3, 22)
         Me.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(178, Byte))
         Me.MaximizeBox = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.MinimizeBox = False
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
