@@ -22,6 +22,7 @@ Friend Class frmCHAPFact
         If adoPrimaryRS.Rows.Count = 0 Then
             VSFlexGrid1.TextMatrix(1, 2) = "كليه اطلاعات"
             VSFlexGrid1.TextMatrix(1, 3) = "GRDB.RPT"
+            Dsc_Srch.glbintChapFile = RTrim(VSFlexGrid1.TextMatrix(1, 3))
             Me.Close()
         Else
             Me.ShowDialog()
