@@ -396,7 +396,7 @@ Partial Class frmCalcDel
 		Me.Name = "frmCalcDel"
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.ShowInTaskbar = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.Text = "برگشت محاسبات قيمت گذاري خروجي"
 		Me.Frame1.ResumeLayout(False)
 		Me.frmFinance.ResumeLayout(False)
