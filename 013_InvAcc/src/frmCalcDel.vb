@@ -60,12 +60,20 @@ Friend Class frmCalcDel
     Private Sub cmbCatCode1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbCatCode1.KeyPress
         Dim KeyAscii As Integer = AscW(e.KeyChar)
         Call PrgKeyPress(KeyAscii, mduRS.KeyMode.F0Form)
+        e.KeyChar = ChrW(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
 
     End Sub
 
     Private Sub cmbCatCode2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbCatCode2.KeyPress
         Dim KeyAscii As Integer = AscW(e.KeyChar)
         Call PrgKeyPress(KeyAscii, mduRS.KeyMode.F0Form)
+        e.KeyChar = ChrW(KeyAscii)
+        If KeyAscii = 0 Then
+            e.Handled = True
+        End If
 
     End Sub
 
