@@ -48,6 +48,7 @@ ErrorHandler:
             End If
         End If
 ErrorExit:
+        Me.Cursor = System.Windows.Forms.Cursors.Default
         DevTools.QueryErrors(False)
     End Sub
     Private Sub cmdDeleteDoc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDeleteDoc.Click
@@ -304,7 +305,7 @@ ErrorHandler:
                 odbcCmd.Dispose()
             End If
             If TypeOf Err.GetException() Is OdbcException Then
-                ExecuteX = -1 * CType(Err.GetException(), OdbcException).ErrorCode
+                ExecuteX = CType(Err.GetException(), OdbcException).ErrorCode
             End If
         Else
             If Not (sqlAdapter Is Nothing Or sqlCmd Is Nothing) Then
