@@ -123,6 +123,7 @@ Friend Class frmCalcRemErrs
         ' The trigger is enabled again only after commit, because the ALTER runs on its own
         ' outside the transaction.
         myTrans.Commit()
+        myTrans = Nothing
         If boolSpTriggerFlag = True Then
             SqlStr = "alter table   dbo.GoodRecDlvH enable trigger Trg_CheckInvVerify"
             If JMPUB.SQLLib.ExecuteX(SqlStr, True, , , , ErrLevel) < -1 Then GoTo ErrHandle
@@ -325,6 +326,7 @@ ErrHandle:
 
     Private Sub chkForm_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkForm.CheckStateChanged
         Dim Index As Integer = chkForm.GetIndex(eventSender)
+        If chkForm(Index).CheckState = System.Windows.Forms.CheckState.Unchecked Then Exit Sub
         Dim i As Integer
         With fgList
 
