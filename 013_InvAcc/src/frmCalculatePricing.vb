@@ -116,7 +116,12 @@ Friend Class frmCalculatePricing
         flxGoodsView.set_Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, 1, 1, flxGoodsView.Rows - 1, flxGoodsView.Cols - 1, clrReset)
         ErrTbl.Rows.Clear()
 
-        If Not FillGoodDays(1, ErrMsg) Then Exit Sub
+        If Not FillGoodDays(1, ErrMsg) Then
+            flxGoodsView.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
+            flxGoodDays.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
 
         flxGoodsView.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
         flxGoodDays.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
@@ -305,6 +310,8 @@ EndofSub:
         Exit Function
 L0:
         ErrStr = Err.Description
+        FillGoodDays = False
+        Exit Function
 EndofSub:
         ErrStr = JMPUB.Pub1.ErrorList.ToString
         FillGoodDays = False
@@ -429,7 +436,7 @@ L0:
                 DR.Item("RDDate") = flxGoodDays.get_TextMatrix(RDDateRow_, 5)
                 DR.Item("ErrDesc") = ErrMsg
                 DR.Item("PricingType") = flxGoods.get_TextMatrix(GoodRow_, 11)
-                DR.Item("PricingType") = flxGoods.get_TextMatrix(GoodRow_, 6)
+                DR.Item("strPricingType") = flxGoods.get_TextMatrix(GoodRow_, 6)
                 ErrTbl.Rows.Add(DR)
                 ErrTbl.AcceptChanges()
                 .set_TextMatrix(RDDateRow_, 4, Trim(ErrMsg))
@@ -634,7 +641,7 @@ L0:
             End If
 
             MyCommand = ""
-            MyCommand = "Select max(IdCalculate) as IdCalculate From Ina_CalculateHistory"
+            MyCommand = "Select max(IdCalculate) as IdCalculate From Ina_CalculateHistory Where CatCode = " & CatCodeText & " And UserCode = " & JMPUB.Pub1.MyUserCode & " And SysCode = " & JMPUB.Pub1.objConnect.SystemCode
 
             dtId = JMPUB.SQLLib.SelectX(MyCommand)
             If dtId.Rows.Count = 0 Then
@@ -657,8 +664,14 @@ L0:
                 End If
                 IsDataLoaded = False
                 BackgroundWorker1.ReportProgress(RowPR)
-                Do Until CType(.RowData(RowPR), Color) = clrRunTime And flxGoodDays.Row = 1 And flxGoodDays.Rows > 1 And IsDataLoaded
+                Do Until IsDataLoaded Or PauseCalculate
+                    System.Threading.Thread.Sleep(1)
                 Loop
+                If PauseCalculate Or BackgroundWorker1.CancellationPending Then
+                    CalculateI = RowPR
+                    e.Cancel = True
+                    GoTo ends
+                End If
                 If .RowData(RowPR) Is Nothing Or CType(.RowData(RowPR), Color) = clrRunTime Then
                     For RowDayXP = 1 To flxGoodDays.Rows - 1
                         If RowDayXP > flxGoodDays.Rows - 1 Then Exit For
@@ -717,6 +730,7 @@ ends:
                 If Not .get_RowIsVisible(e.ProgressPercentage) Then .TopRow = e.ProgressPercentage
                 If Not FillGoodDays(e.ProgressPercentage, ErrMsg) Then
                     BackgroundWorker1.CancelAsync()
+                    IsDataLoaded = True
                     Exit Sub
                 End If
                 If Not flxGoodDays.get_RowIsVisible(1) Then flxGoodDays.TopRow = 1
@@ -770,6 +784,9 @@ ends:
             ChkComboGood.Properties.DataSource = dt
             ChkComboGood.Properties.ValueMember = "GoodCode"
             ChkComboGood.Properties.DisplayMember = "GoodName"
+        Else
+            ChkComboGood.Properties.DataSource = Nothing
+            ChkComboGood.EditValue = Nothing
         End If
         txtCatCode.Text = cmbCatCode.SelectedValue
         dt.Dispose()
