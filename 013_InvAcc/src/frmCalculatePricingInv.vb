@@ -122,6 +122,8 @@ L0:
             End If
         End If
 L1: QueryErrors(False)
+    flxGoods.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.Direct
+    flxGoodDays.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.Direct
     Me.Cursor = System.Windows.Forms.Cursors.Default
 	End Sub
  
@@ -164,7 +166,7 @@ L1: QueryErrors(False)
         ElseIf CallType = 2 Then
             dtbCat = SelectX(" Select CatCode , Ltrim(RTrim(CatName)) as CatName From  GoodCategory  Where CatClassCode=4 Order By CatCode ", Nothing, "", True, 0, 200, False, False, 3600)
         End If
-        If dtbCat.Rows.Count > 0 Then
+        If dtbCat IsNot Nothing AndAlso dtbCat.Rows.Count > 0 Then
             cmbCatCode.DataSource = dtbCat
             cmbCatCode.SelectedValue = dtbCat.Rows(0)("CatCode")
             txtCatCode.Text = dtbCat.Rows(0)("CatCode")
@@ -374,9 +376,9 @@ L1:     QueryErrors(False)
 				End If
 				prgCalculate.Value = GoodRow
                 If Trim(txtCatCode.Text) = 11 Or Trim(txtCatCode.Text) = 21 Then
-                    TempCmd = "( Select * from Ina_fnNegCardexListInv('" & SqlText(Trim(txtFinancYear.Text)) & "'," & DtoN(mseToDate.Text) & "," & CatCodeSql() & ",'" & SqlText(Trim(.TextMatrix(GoodRow, clGoodCode))) & "' ," & ChkComboInv.EditValue & " ) ) T "
+                    TempCmd = "( Select * from Ina_fnNegCardexListInv('" & SqlText(Trim(txtFinancYear.Text)) & "'," & DtoN(mseToDate.Text) & "," & CatCodeSql() & ",'" & SqlText(Trim(.TextMatrix(GoodRow, clGoodCode))) & "' ,'" & SqlText(NullCheck(ChkComboInv.EditValue.ToString, "")) & "' ) ) T "
                 Else
-                    TempCmd = "( Select * from Ina_fnNegCardexListInv('" & SqlText(Trim(txtFinancYear.Text)) & "'," & DtoN(mseToDate.Text) & "," & CatCodeSql() & ",'" & SqlText(Trim(.TextMatrix(GoodRow, clGoodCode))) & "' ," & ChkComboInv.EditValue & " ) ) T "
+                    TempCmd = "( Select * from Ina_fnNegCardexListInv('" & SqlText(Trim(txtFinancYear.Text)) & "'," & DtoN(mseToDate.Text) & "," & CatCodeSql() & ",'" & SqlText(Trim(.TextMatrix(GoodRow, clGoodCode))) & "' ,'" & SqlText(NullCheck(ChkComboInv.EditValue.ToString, "")) & "' ) ) T "
                 End If
                 If UseX(TempCmd, " GoodCode='" & SqlText(Trim(.TextMatrix(GoodRow, clGoodCode))) & "'", Nothing, "", 0, 200, False, 3600).Rows.Count > 0 Then
                     .RowData(GoodRow) = System.Drawing.Color.Yellow
@@ -442,7 +444,7 @@ L1:     QueryErrors(False)
                 GoTo L2
             End If
             cmd = ""
-            cmd = "Select Max(IdCalculate) as IdCalculate From Ina_CalculateHistory"
+            cmd = "Select Max(IdCalculate) as IdCalculate From Ina_CalculateHistory Where UserCode = " & MyUserCode & " And SysCode = " & CStr(objConnect.SystemCode) & " And CatCode = " & CatCodeSql()
             dtbInaCalculateHistory = SelectX(cmd, Nothing, "", True, 0, 200, False, False, 3600)
 
             If dtbInaCalculateHistory.Rows.Count = 0 Then
@@ -475,7 +477,7 @@ L1:     QueryErrors(False)
                         For DayRow = 1 To flxGoodDays.Rows - 1
                             cmd = " Insert Into #GoodList(GoodCode , RDDate , ErrDesc , PricingType,strPricingType) " & "Values( "
                             cmd &= "'" & Trim(.TextMatrix(GoodRow, clGoodCode)) & "'," & Trim(CStr(flxGoodDays.TextMatrix(DayRow, clRDDate))) & ",Null,Null,Null )"
-                            If ExecuteX(cmd, , , , , ErrLevel + 1) < 0 Then Resume Next
+                            If ExecuteX(cmd, , , , , ErrLevel + 1) < 0 Then Continue For
                         Next
                         For DayRow = 1 To flxGoodDays.Rows - 1
                             If PauseCalculate = True Then
@@ -486,9 +488,9 @@ L1:     QueryErrors(False)
                             End If
                             flxGoodDays.Cell(6, DayRow, 0, DayRow, flxGoodDays.Cols - 1) = System.Drawing.Color.LimeGreen
                             If Trim(txtCatCode.Text) = 11 Or Trim(txtCatCode.Text) = 21 Then
-                                cmd = "EXEC  dbo.Ina_spAVGCalculatePriceInv '" & Trim(txtFinancYear.Text) & "','" & Trim(.TextMatrix(GoodRow, clGoodCode)) & "'," & Trim(CStr(flxGoodDays.TextMatrix(DayRow, clRDDate))) & "," & CStr(objConnect.SystemCode) & "," & MyUserCode & "," & ChkComboInv.Properties.Items(i).Value & "," & dtbInaCalculateHistory.Rows(0)("IdCalculate")
+                                cmd = "EXEC  dbo.Ina_spAVGCalculatePriceInv '" & SqlText(Trim(txtFinancYear.Text)) & "','" & Trim(.TextMatrix(GoodRow, clGoodCode)) & "'," & Trim(CStr(flxGoodDays.TextMatrix(DayRow, clRDDate))) & "," & CStr(objConnect.SystemCode) & "," & MyUserCode & "," & ChkComboInv.Properties.Items(i).Value & "," & dtbInaCalculateHistory.Rows(0)("IdCalculate")
                             Else
-                                cmd = "EXEC  dbo.Ina_spAVGCalculatePriceInv '" & Trim(txtFinancYear.Text) & "','" & Trim(.TextMatrix(GoodRow, clGoodCode)) & "'," & Trim(CStr(flxGoodDays.TextMatrix(DayRow, clRDDate))) & "," & CStr(objConnect.SystemCode) & "," & MyUserCode & "," & ChkComboInv.Properties.Items(i).Value & "," & dtbInaCalculateHistory.Rows(0)("IdCalculate")
+                                cmd = "EXEC  dbo.Ina_spAVGCalculatePriceInv '" & SqlText(Trim(txtFinancYear.Text)) & "','" & Trim(.TextMatrix(GoodRow, clGoodCode)) & "'," & Trim(CStr(flxGoodDays.TextMatrix(DayRow, clRDDate))) & "," & CStr(objConnect.SystemCode) & "," & MyUserCode & "," & ChkComboInv.Properties.Items(i).Value & "," & dtbInaCalculateHistory.Rows(0)("IdCalculate")
                             End If
                             If ExecuteX(cmd, , , , , ErrLevel + 1) < 0 Then
                                 .Cell(6, GoodRow, 0, GoodRow, .Cols - 1) = System.Drawing.Color.Pink
@@ -514,6 +516,14 @@ L1:     QueryErrors(False)
                 .Cell(6, .Row, 0, .Row, .Cols - 1) = System.Drawing.Color.White
                 .RowData(.Row) = System.Drawing.Color.White
                 flxGoodDays.Cell(6, 1, 0, flxGoodDays.Rows - 1, flxGoodDays.Cols - 1) = System.Drawing.Color.White
+                If Not PauseCalculate Then
+                    For GoodRow = 1 To .Rows - 1
+                        If CType(.RowData(GoodRow), System.Drawing.Color) <> System.Drawing.Color.Yellow Then
+                            .RowData(GoodRow) = System.Drawing.Color.White
+                        End If
+                    Next GoodRow
+                    CalculateI = 1
+                End If
             Next
             .Enabled = True
             flxGoodDays.Enabled = True
@@ -541,6 +551,11 @@ L2:
             Flg = False
         End If
         QueryErrors(False)
+        flxGoods.Enabled = True
+        flxGoodDays.Enabled = True
+        cmdLoadData.Enabled = True
+        cmdCalculate.Visible = True
+        cmdPause.Visible = False
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
 
