@@ -302,7 +302,7 @@ Partial Class frmCalculatePricingType
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me._cmdAction_1
+        Me.CancelButton = Me._cmdAction_0
         Me.ClientSize = New System.Drawing.Size(705, 447)
         Me.Controls.Add(Me.Frame3)
         Me.Controls.Add(Me.Frame2)
