@@ -35,7 +35,6 @@ Friend Class frmCalculatePricingType
                 Me.Close()
                 ' Update
             Case 1
-                ' Index 1 is also the form's CancelButton, so pressing Escape runs this save.
                 Call PostData()
 
                 ' Refresh
@@ -61,14 +60,14 @@ Friend Class frmCalculatePricingType
 
         Condition = ""
         ' With an empty category box, every item in every category is loaded.
-        If Trim(cmbCategory.Text) <> "" Then
+        If Trim(cmbCategory.Text) <> "" AndAlso cmbCategory.SelectedValue IsNot Nothing Then
             Condition = " dbo.Good.CatCode=" & cmbCategory.SelectedValue
         End If
 
 
         SqlStr = "SELECT   dbo.Good.CatCode, dbo.GoodCategory.CatName , dbo.Good.GoodCode, " _
-            & " dbo.Good.GoodName, dbo.Good.CalculatePricingType,Case Good.CalculatePricingType " _
-            & "  When 0 Then 'AVG'     When 1 Then 'FIFO'    When 2 Then 'LIFO'    Else Null          END  As NameCalculatePricingType " _
+            & " dbo.Good.GoodName, Case Good.CalculatePricingType " _
+            & "  When 0 Then 'AVG'     When 1 Then 'FIFO'    When 2 Then 'LIFO'    Else Null          END  As NameCalculatePricingType, dbo.Good.CalculatePricingType " _
             & "FROM    dbo.Good INNER JOIN        dbo.GoodCategory         " _
             & "ON dbo.Good.CatCode = dbo.GoodCategory.CatCode"
 
@@ -211,6 +210,8 @@ Error_Handler:
             TmpTrans.Rollback()
             Trans = False
         End If
+        If Cmd IsNot Nothing Then Cmd.Dispose()
+        If TmpTrans IsNot Nothing Then TmpTrans.Dispose()
         PushErr("CmdSave: Can't Complete The Operations!", Index)
         Call QueryErrors(False)
         Me.Cursor = Cursors.Default
