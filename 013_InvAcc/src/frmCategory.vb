@@ -311,8 +311,8 @@ L2:
         BeforeWas = VSCATEGORY.get_TextMatrix(eventArgs.Row, eventArgs.Col)
 
         ' The category code is the key in the UPDATE and DELETE statements, so it can only be
-        ' edited on unsaved new rows; the last row is exempt from this lock.
-        If eventArgs.Row < VSCATEGORY.Rows - 1 Then
+        ' edited on unsaved new rows.
+        If eventArgs.Row > 0 Then
             If eventArgs.Col = colCatCode And VSCATEGORY.get_TextMatrix(eventArgs.Row, colNewFlag) <> "1" Then eventArgs.Cancel = True
         End If
     End Sub
@@ -405,12 +405,12 @@ L2:
         Rs = SQLLib.UseX("GoodCatFeature", "", Nothing, "", 0, 200, False, 3600)
 
         If Rs.Rows.Count > 0 Then
-            ' Feature row c labels grid column 11 + c, e.g. row 3 names column 14.
+            ' Feature field c of the first row labels grid column 11 + c, e.g. field 3 names column 14.
             For c = 0 To 14
-                If IsDBNull(Rs.Rows(c)) Then
+                If IsDBNull(Rs.Rows(0)(c)) Then
                     VSCATEGORY.set_ColHidden(11 + c, True)
                 Else
-                    VSCATEGORY.set_TextMatrix(0, 11 + c, Rs.Rows(c).ToString)
+                    VSCATEGORY.set_TextMatrix(0, 11 + c, Rs.Rows(0)(c).ToString)
                 End If
             Next c
         End If
@@ -420,10 +420,10 @@ L2:
         For r = 1 To VSCATEGORY.Rows - 1
             For c = 1 To VSCATEGORY.Cols - 1
                 If Type.GetTypeCode(VSCATEGORY.get_ColDataType(c)) = TypeCode.Boolean Then
-                    ' Boolean cells use 1/0: "TRUE" becomes 1, and "FALSE" or "-1" become 0.
-                    If UCase(VSCATEGORY.get_TextMatrix(r, c)) = "TRUE" Then
+                    ' Boolean cells use 1/0: "TRUE" or "-1" becomes 1, and "FALSE" becomes 0.
+                    If UCase(VSCATEGORY.get_TextMatrix(r, c)) = "TRUE" Or UCase(VSCATEGORY.get_TextMatrix(r, c)) = "-1" Then
                         VSCATEGORY.set_TextMatrix(r, c, 1)
-                    ElseIf UCase(VSCATEGORY.get_TextMatrix(r, c)) = "FALSE" Or UCase(VSCATEGORY.get_TextMatrix(r, c)) = "-1" Then
+                    ElseIf UCase(VSCATEGORY.get_TextMatrix(r, c)) = "FALSE" Then
                         VSCATEGORY.set_TextMatrix(r, c, 0)
                     End If
                 End If
@@ -453,7 +453,7 @@ L2:
         For c = 1 To VSCATEGORY.Cols - 1
             If Not VSCATEGORY.get_ColHidden(c) And Trim(VSCATEGORY.get_TextMatrix(r, c)) <> "" Then
                 FIELDS = FIELDS & IIf(FIELDS = "", "", " , ") & VSCATEGORY.get_ColKey(c)
-                VALUES = VALUES & IIf(VALUES = "", "", " , ") & SqlLiteral(VSCATEGORY.get_TextMatrix(r, c))
+                VALUES = VALUES & IIf(VALUES = "", "", " , ") & IIf(c = colCatName Or c = colDetailName, "N", "") & SqlLiteral(VSCATEGORY.get_TextMatrix(r, c))
             End If
         Next
 
