@@ -16,7 +16,11 @@ Friend Class frmCompanyPersonels
 		If IsNumeric(vsfCompanyPersonels.get_TextMatrix(vsfCompanyPersonels.Row, 1)) Then Call ExecuteX(Str5, False, 200, False, True, 0, Nothing)
 		Str5 = "CompanyCode = " & Str(CompanyCode)
 		Call Tools.ReportFGOLE("CompanyPersonels", vsfCompanyPersonels, Str5, False, True, False, -1, 1, Nothing, "")
+		Dim Adp As DataView 
+		Adp = New DataView(SelectX("Select IsNull(MAx(PersonID),0) as MAXPrsID From CompanyPersonels ", Nothing, "", True, 0, 200, False, False, 3600))
 		vsfCompanyPersonels.Rows = vsfCompanyPersonels.Rows + 1
+		vsfCompanyPersonels.set_TextMatrix(vsfCompanyPersonels.Rows - 1, 5, CStr(True))
+		vsfCompanyPersonels.set_TextMatrix(vsfCompanyPersonels.Rows - 1, 1, Adp.Item(0).Item("MaxPrsID") + 1)
 		
 	End Sub
 	
