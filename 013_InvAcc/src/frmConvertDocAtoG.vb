@@ -59,6 +59,7 @@ Friend Class frmConvertDocAtoG
     Dim OldPSaleRedOtherPrice As Decimal
     Dim OldPSaleRedGoalPrice As Decimal
     Dim OldPSaleRedPrice As Decimal
+    Dim SaveDone As Boolean
 #End Region
 #Region "Cmb Definitions"
     Private Sub DataCombo1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbCompany.KeyPress
@@ -109,6 +110,10 @@ Friend Class frmConvertDocAtoG
 #End Region
 #Region "ok ,cencel Btn"
     Private Sub okbutton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles okbutton.Click
+        If Not UserAcR.IsWrite Then
+            Msg("اجازه ثبت نداريد.", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
         Save_Form(True)
     End Sub
 
@@ -206,9 +211,10 @@ ShowFGOLE_Err:
             MsgBox("اطلاعات فوق هنوز ثبت موقت نشده ", vbInformation)
             Exit Sub
         End If
-        ' Pending edits are written first so the procedure works from the stored draft. Save_Form
-        ' returns nothing, so this step runs even if that save was refused or rolled back.
+        ' Pending edits are written first so the procedure works from the stored draft. If that
+        ' save was refused or rolled back, no voucher is created.
         Call Save_Form(False)
+        If Not SaveDone Then Exit Sub
 
 
         ' Keys are taken from the first detail row, so the grid must hold a single supplier, year
@@ -361,6 +367,7 @@ CmdDocIns_Err:
         Dim Trans As SqlTransaction
         Dim State As Integer
         Dim TempDocNo As String = ""
+        SaveDone = False
         For i = 1 To fgList.Rows - 1
             If fgList.TextMatrix(i, clTempDocNo).Trim <> "" Then
 
@@ -423,6 +430,7 @@ NextDet:
         ' Commit is reached only after every row succeeds. Any failed statement or runtime error
         ' rolls back the whole batch.
         Trans.Commit()
+        SaveDone = True
         DisOrEnaAll(False)
         If Cnf = True Then
             MsgBox(".ثبت موقت انجام شد", MsgBoxStyle.MsgBoxRight)
@@ -468,6 +476,10 @@ TransRoolBack:
 
 #Region "CmdDelAll_Click"
     Private Sub CmdDelAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdDelAll.Click
+        If Not UserAcR.IsWrite Then
+            Msg("اجازه ثبت نداريد.", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
         Dim TempDocNo As String = ""
         Dim OrderNo As Integer = 0
         If fgList.Rows <= 2 Then
@@ -508,6 +520,10 @@ TransRoolBack:
 #End Region
 #Region "CmdDocDel_Click"
     Private Sub CmdDocDel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdDocDel.Click
+        If Not UserAcR.IsWrite Then
+            Msg("اجازه ثبت نداريد.", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
         Dim TempDocNo As String = ""
         Dim OrderNo As Integer = 0
         If MsgBox("ایا حذف سند انجام شود ؟", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
@@ -634,9 +650,10 @@ CmdDocDel_Err:
     End Sub
 
     Private Sub txtRedAfter_ValueChanged(sender As Object, e As EventArgs) Handles txtRedAfter.ValueChanged
-        ' RedAfter is written into every saved row from this box. A nonzero change therefore flags
-        ' all detail rows EDIT so that Save_Form rewrites them.
-        If txtRedAfter.Value <> 0 Then
+        ' RedAfter is written into every saved row from this box. Any change therefore flags
+        ' all detail rows EDIT so that Save_Form rewrites them (not while the designer sets the
+        ' box, before the grid has its columns).
+        If fgList.Rows > 1 And fgList.Cols > clFlag Then
             For r As Integer = 1 To fgList.Rows - 1
                 If Not fgList.IsSubtotal(r) Then
                     fgList.TextMatrix(r, clFlag) = "EDIT"
@@ -647,9 +664,9 @@ CmdDocDel_Err:
 
 
     Private Sub fgList_AfterSubtotal(sender As Object, e As C1.Win.C1FlexGrid.SubtotalEventArgs) Handles fgList.AfterSubtotal
-        ' Only a positive total of the correction column is shown. A zero or negative total leaves
+        ' Only a non-negative total of the correction column is shown. A negative total leaves
         ' the box's previous value.
-        If e.AggregateValue > 0 Then
+        If e.AggregateValue >= 0 Then
             Select Case e.TotalOn
                 Case clEslahiPrice
                     txtEslahiPriceSum.Text = e.AggregateValue
