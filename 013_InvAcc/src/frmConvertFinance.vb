@@ -42,6 +42,8 @@ Friend Class frmConvertFinance
                         Else
                             Me.Cursor = Cursors.Default
                             Rs.Dispose()
+                            Tn.Rollback()
+                            InTransaction = False
                             Exit Sub
                         End If
                     Else
