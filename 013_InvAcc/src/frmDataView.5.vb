@@ -16,8 +16,8 @@ Partial Class frmDataView
         EqGrid.OptionsBehavior.Editable = False
 
         Me.Text = "نمایش آرشیو اطلاعات"
-        ' Any error from here on jumps to L0, which restores the cursor and leaves the form
-        ' silently.
+        ' Any error from here on jumps to L0, which restores the cursor and shows the error
+        ' message.
         On Error GoTo L0
         Dim mySt As String = _LQuery + _LCluase
         Dim PeopleDS As DataTable
@@ -47,7 +47,7 @@ Partial Class frmDataView
 
         For i As Integer = 0 To LFields.Length - 1
             Dim LColumn As GridColumn = EqGrid.Columns.ColumnByFieldName(LFields(i).Trim)
-            LColumn.Caption = LCapt(i)
+            If LColumn IsNot Nothing AndAlso i < LCapt.Length Then LColumn.Caption = LCapt(i)
         Next
 
         EqList.EndUpdate()
@@ -56,6 +56,7 @@ Partial Class frmDataView
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If Err.Number <> 0 Then MsgBox(Err.Description)
         Exit Sub
     End Sub
 
@@ -208,7 +209,7 @@ L0:
         ' Lookups use left joins, so an item whose code has no matching description row still
         ' appears, with a NULL description.
         mySt += " LEFT OUTER JOIN dbo.A_TotalAccIdent TOT ON AI.TotalAccCode = TOT.TotalAccCode"
-        mySt += " LEFT OUTER JOIN dbo.A_AstAccIdent AST  ON AI.TotalAccCode = AST.TotalAccCode"
+        mySt += " LEFT OUTER JOIN dbo.A_AstAccIdent AST  ON AI.TotalAccCode = AST.TotalAccCode AND AI.AstAccCode = AST.AstAccCode"
         mySt += " LEFT OUTER JOIN dbo.A_DetailAccIdent D1 ON AI.DetailAccCode = D1.DetailAccCode"
         mySt += " LEFT OUTER JOIN dbo.A_DetailAccIdent D2 ON AI.DetailAccCode2 = D2.DetailAccCode"
         mySt += " LEFT OUTER JOIN dbo.A_DetailAccIdent D3 ON AI.DetailAccCode3 = D3.DetailAccCode"
@@ -282,7 +283,7 @@ L0:
         For i = 0 To PeopleDS.Columns.Count - 1
             Dim isVisible As Boolean = True
             With PeopleDS.Columns(i)
-                If .DataType Is [Type].GetType("Boolean") Or .DataType Is [Type].GetType("Byte") Then
+                If .DataType Is GetType(Boolean) Or .DataType Is [Type].GetType("Byte") Then
                     If EqGrid.Columns(i).FieldName = "FlagH" Or EqGrid.Columns(i).FieldName = "FlagR" Then
                         EqGrid.Columns(i).OptionsColumn.ReadOnly = False
                         EqGrid.Columns(i).UnboundType = DevExpress.Data.UnboundColumnType.Boolean
@@ -309,13 +310,13 @@ L0:
                     End If
                     EqGrid.Columns(i).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
                     EqGrid.Columns(i).Visible = isVisible
-                ElseIf .DataType Is [Type].GetType("String") Then
+                ElseIf .DataType Is GetType(String) Then
                     EqGrid.Columns(i).OptionsColumn.ReadOnly = True
                     EqGrid.Columns(i).UnboundType = DevExpress.Data.UnboundColumnType.String
                     EqGrid.Columns(i).OptionsColumn.AllowEdit = False
                     EqGrid.Columns(i).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Near
                     EqGrid.Columns(i).Visible = isVisible
-                ElseIf .DataType Is [Type].GetType("Date") Then
+                ElseIf .DataType Is GetType(Date) Then
                     EqGrid.Columns(i).OptionsColumn.ReadOnly = True
                     EqGrid.Columns(i).UnboundType = DevExpress.Data.UnboundColumnType.DateTime
                     EqGrid.Columns(i).OptionsColumn.AllowEdit = False
