@@ -17,7 +17,7 @@ Partial Class frmDataView
         ' constant placeholders that the query never fills from the tables.
         QUEve = "SELECT 0 as RowId, cast(0  as Bit) as Sel ,cast(A.AutoFlag as bit) as AutoFlag,A.DocStatus,case when A.DocStatus=0 then 'بررسی نشده' when A.DocStatus=1 then 'تایید نشده' when  A.DocStatus=2 then 'تایید شده' end As DocStatusName,A.FinancYear,A.TempDocNo,A.AlDocNo,A.TotaldocNo,A.StrDocDate,A.DocDate,A.InsertDate,A.SystemCode,S.SysDesc,A.UserCode,U.UserName,A.OKUserCode,UOK.UserName AS OKUserName,A.DocOpCode,BD.DocDesc AS BDocDesc,A.DocDesc,cast(0 as bit) as FlagH,AI.TotalAccCode,TOT.TotalAccDesc,AI.AstAccCode,AST.AstAccDesc,AI.DetailAccCode2,D2.DetailAccDesc AS DetailAccDesc2,AI.DetailAccCode,D1.DetailAccDesc AS DetailAccDesc1,AI.DetailAccCode3,D3.DetailAccDesc AS DetailAccDesc3,AI.ArticleDesc,AI.DebtPrice,AI.CredPrice,AI.idRow,AI.idAutoDoc,cast(0 as bit) as  FlagR" _
                 + " FROM dbo.A_AccDocuments A INNER join dbo.A_AccDocItems AI ON A.FinancYear = AI.FinancYear AND A.TempDocNo = AI.TempDocNo LEFT OUTER JOIN dbo.A_TotalAccIdent TOT ON AI.TotalAccCode = TOT.TotalAccCode LEFT OUTER JOIN dbo.A_AstAccIdent AST " _
-                + " ON AI.TotalAccCode = AST.TotalAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D1 ON AI.DetailAccCode = D1.DetailAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D2 ON AI.DetailAccCode2 = D2.DetailAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D3 ON AI.DetailAccCode3 = D3.DetailAccCode LEFT OUTER JOIN dbo.Z_Systems S ON A.SystemCode=S.SysCode LEFT OUTER JOIN dbo.Z_Users U ON A.UserCode = U.UserCode LEFT OUTER JOIN dbo.Z_Users UOK ON A.OKUserCode = UOK.UserCode LEFT OUTER JOIN dbo.BaseDoc BD ON A.DocOpCode = BD.OpCode Where DocDate BetWeen " & DtoN(TxtFdate.Text).ToString & " And " & DtoN(TxtTdate.Text).ToString
+                + " ON AI.TotalAccCode = AST.TotalAccCode AND AI.AstAccCode = AST.AstAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D1 ON AI.DetailAccCode = D1.DetailAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D2 ON AI.DetailAccCode2 = D2.DetailAccCode LEFT OUTER JOIN dbo.A_DetailAccIdent D3 ON AI.DetailAccCode3 = D3.DetailAccCode LEFT OUTER JOIN dbo.Z_Systems S ON A.SystemCode=S.SysCode LEFT OUTER JOIN dbo.Z_Users U ON A.UserCode = U.UserCode LEFT OUTER JOIN dbo.Z_Users UOK ON A.OKUserCode = UOK.UserCode LEFT OUTER JOIN dbo.BaseDoc BD ON A.DocOpCode = BD.OpCode Where DocDate BetWeen " & DtoN(TxtFdate.Text).ToString & " And " & DtoN(TxtTdate.Text).ToString
 
         Me.Cursor = Cursors.WaitCursor
 
@@ -136,7 +136,7 @@ Partial Class frmDataView
             c = fgList.Cols(i)
             ' Bit columns split two ways. FlagH and FlagR stay read-only and hidden, while the
             ' rest (Sel, AutoFlag) become editable check cells.
-            If (c.DataType Is Type.GetType("Boolean") Or c.DataType Is Type.GetType("Byte")) Then
+            If (c.DataType Is GetType(Boolean) Or c.DataType Is GetType(Byte)) Then
                 If (fgList.Cols(i).Name = "FlagH" Or fgList.Cols(i).Name = "FlagR") Then
                     fgList.Cols(i).AllowEditing = False
                     fgList.Cols(i).DataType = Type.GetType(EEtype.Boolean)
@@ -152,7 +152,7 @@ Partial Class frmDataView
                     fgList.Cols(i).TextAlign = TextAlignEnum.LeftCenter
                     fgList.Cols(i).Visible = V
                 End If
-            ElseIf c.DataType.IsValueType AndAlso Not c.DataType Is Type.GetType("Date") Then
+            ElseIf c.DataType.IsValueType AndAlso Not c.DataType Is GetType(Date) Then
                 fgList.Cols(i).AllowEditing = False
                 fgList.Cols(i).DataType = Type.GetType(EEtype.CY)
                 fgList.Cols(i).Format = "N0"
@@ -161,14 +161,14 @@ Partial Class frmDataView
 
                 fgList.Cols(i).TextAlign = TextAlignEnum.GeneralCenter
                 fgList.Cols(i).Visible = V
-            ElseIf c.DataType Is Type.GetType("String") Then
+            ElseIf c.DataType Is GetType(String) Then
                 ' The later AllowEditing = False wins, so string columns are read-only.
                 fgList.Cols(i).AllowEditing = True
                 fgList.Cols(i).DataType = Type.GetType(EEtype.TX)
                 fgList.Cols(i).AllowEditing = False
                 fgList.Cols(i).TextAlign = TextAlignEnum.GeneralCenter
                 fgList.Cols(i).Visible = V
-            ElseIf c.DataType Is Type.GetType("Date") Then
+            ElseIf c.DataType Is GetType(Date) Then
                 ' As with strings, the final assignment leaves date columns read-only.
                 fgList.Cols(i).AllowEditing = True
                 fgList.Cols(i).DataType = Type.GetType(EEtype.dat)
@@ -275,12 +275,15 @@ Partial Class frmDataView
 
     End Sub
 
+    Private modifiedCellFont As Font
+
     Private Sub EqGrid_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles EqGrid.RowCellStyle
         ' RowCellStyle fires for every painted cell, so this lookup runs on each repaint.
         If CellExists(EqGrid.GetDataSourceRowIndex(e.RowHandle), e.Column) Then
             e.Appearance.BackColor = Color.ForestGreen
             e.Appearance.BackColor2 = Color.LimeGreen
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            If modifiedCellFont Is Nothing Then modifiedCellFont = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.Font = modifiedCellFont
         End If
     End Sub
 
@@ -292,6 +295,11 @@ Partial Class frmDataView
         Dim cell As DevExpress.XtraGrid.Views.Base.GridCell = modifiedCells.Where(Function(c) c.RowHandle = sourceRowIndex AndAlso c.Column Is col).FirstOrDefault
         Return (cell IsNot Nothing)
     End Function
+
+    Private Sub DisposeModifiedCellFont(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If modifiedCellFont IsNot Nothing Then modifiedCellFont.Dispose()
+        modifiedCellFont = Nothing
+    End Sub
 #End Region
     Private Sub EqList_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EqList.KeyDown
         If (e.Control AndAlso e.KeyCode = Keys.H) Then
@@ -312,7 +320,7 @@ Partial Class frmDataView
 
 
     Private Sub EqList_PreviewKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles EqList.PreviewKeyDown
-        If e.KeyCode = Keys.F AndAlso e.KeyCode = Keys.Control Then
+        If e.KeyCode = Keys.F AndAlso e.Control Then
             EqList.EndUpdate()
         End If
     End Sub
