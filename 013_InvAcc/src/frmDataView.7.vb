@@ -180,9 +180,7 @@ Partial Friend Class frmDataView
         Dim SaveFFD As New SaveFileDialog
         Dim myFileName As String
 
-        ' From here on, any error is skipped and execution continues with the next line. A failed
-        ' export therefore shows no message.
-        On Error Resume Next
+        ' A failed export shows the error message to the user.
 
         SaveFFD.Filter = filter
         SaveFFD.Title = title
@@ -196,11 +194,15 @@ Partial Friend Class frmDataView
                 Dim CursorSave As Cursor = Cursor.Current
                 Cursor.Current = Cursors.WaitCursor
                 ' Only EqGrid is exported, whichever view is currently displayed.
-                EqGrid.ExportToXlsx(myFileName)
+                Try
+                    EqGrid.ExportToXlsx(myFileName)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                End Try
                 Cursor.Current = CursorSave
             End If
-            SaveFFD.Dispose()
         End If
+        SaveFFD.Dispose()
     End Sub
 
     Private Sub MnuSel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuSel.Click
@@ -231,7 +233,7 @@ Partial Friend Class frmDataView
         Dim gView As GridView = TryCast(sender, GridView)
         ' Numbering uses the data-source position, not the on-screen position, so sorting or
         ' filtering does not renumber rows. Source row 0 shows "1", row 4 shows "5".
-        If (e.Column.FieldName = "RowId") AndAlso gView.IsValidRowHandle(e.ListSourceRowIndex) Then
+        If (e.Column.FieldName = "RowId") AndAlso e.ListSourceRowIndex >= 0 Then
             e.DisplayText = (e.ListSourceRowIndex + 1).ToString()
         End If
     End Sub
