@@ -100,7 +100,7 @@ RD_Srch_1:
 
         ' The original filter and the letter-swapped copy are ORed, so rows stored with either
         ' letter form match.
-        FilterStr = FilterStr & " OR " & TmpStr
+        FilterStr = IIf(FilterStr = "", "1 = 1", FilterStr & " OR " & TmpStr)
         Dim tblData, tblGrp As DataTable
         If BaseTableName <> "" Then
             Dim tString() As String
@@ -280,7 +280,7 @@ RD_Srch_1:
                 'جستجوي منبع
                 Me.Text = "جستجوي منبع"
                 ' The derived table is aliased T so it can stand directly after FROM.
-                TableName = "( SELECT grpDesc,RPID,RPDsc FROM  RecPayType RT INNER JOIN R_RPGroup RG ON RT.grpCode = RG.grpCode WHERE     RT.RPCode = 1) T "
+                TableName = "( SELECT RT.grpCode,grpDesc,RPID,RPDsc FROM  RecPayType RT INNER JOIN R_RPGroup RG ON RT.grpCode = RG.grpCode WHERE     RT.RPCode = 1) T "
                 FieldCode = "RPID"
                 FieldDesc = "RPDsc"
                 BaseTableName = "R_RPGroup"
@@ -290,7 +290,7 @@ RD_Srch_1:
             Case 9
                 'جستجوي مصرف
                 Me.Text = "جستجوي مصرف"
-                TableName = "( SELECT grpDesc,RPID,RPDsc FROM  RecPayType RT INNER JOIN R_RPGroup RG ON RT.grpCode = RG.grpCode WHERE  RT.RPCode = 2) T"
+                TableName = "( SELECT RT.grpCode,grpDesc,RPID,RPDsc FROM  RecPayType RT INNER JOIN R_RPGroup RG ON RT.grpCode = RG.grpCode WHERE  RT.RPCode = 2) T"
                 FieldCode = "RPID"
                 FieldDesc = "RPDsc"
                 BaseTableName = "R_RPGroup"
@@ -315,7 +315,7 @@ RD_Srch_1:
                 FieldCode = "AssetNo"
                 FieldDesc = "AssetName"
                 BaseTableName = "Ast_AssetCategory"
-                fldRBaseCode = "AstCatCode"
+                fldRBaseCode = "A.AstCatCode"
                 fldPBaseCode = "AstCatCode"
                 fldBaseName = "AstCatName"
             Case 11
@@ -354,7 +354,7 @@ RD_Srch_1:
             Case 14
                 'جستجوی سمت
                 Me.Text = "جستجوی سمت"
-                TableName = "P_Base " & " WHERE  BaseType = 22"
+                TableName = "( SELECT * FROM P_Base " & " WHERE  BaseType = 22) T"
                 FieldCode = "idBase"
                 FieldDesc = "BaseDesc"
                 BaseTableName = ""
@@ -400,6 +400,7 @@ RD_Srch_1:
     Private Sub dgList_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles dgList.MouseDoubleClick
         ' Columns are read by FieldCode and FieldDesc, so every result table must contain those
         ' column names.
+        If AdcHelpSource.Count <= 0 Then Exit Sub
         Dsc_Srch.fvpCode = AdcHelpSource.Current(FieldCode)
         Dsc_Srch.fvpDesc = AdcHelpSource.Current(FieldDesc)
         Me.Close()
@@ -476,7 +477,11 @@ RD_Srch_1:
             Next
             ' The filter is reassigned for every row of tblA, which changes tblB's shared
             ' DefaultView.
-            dv.RowFilter = sKey & " = " & row.Item(sKey).ToString
+            If IsDBNull(row.Item(sKey)) Then
+                dv.RowFilter = sKey & " IS NULL"
+            Else
+                dv.RowFilter = sKey & " = " & row.Item(sKey).ToString
+            End If
             ' Zero or duplicate matches leave the colsB values as DBNull.
             If dv.Count = 1 Then
                 For Each sColName As String In colsB
