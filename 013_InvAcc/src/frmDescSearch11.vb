@@ -32,7 +32,9 @@ Friend Class frmDescSearch11
 
         If rs.Rows.Count = 0 Then
             MsgBox("كدي براي محدوده مذكور موجود نميباشد")
-            ' This path returns before Load runs, so the Dsc_Srch values are not reset.
+            ' This path returns before Load runs, so the Dsc_Srch values are reset here.
+            Dsc_Srch.fvpCode = 0
+            Dsc_Srch.fvpDesc = ""
             Close()
             Exit Sub
         End If
@@ -199,9 +201,9 @@ err_:
     End Sub
 
     Private Sub dgList_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgList.MouseDoubleClick
-        If Not IsNothing(AdcHelpSource(0)("scode")) Then
-            Dsc_Srch.fvpCode = AdcHelpSource(0)("scode")
-            Dsc_Srch.fvpDesc = AdcHelpSource(0)("SName")
+        If AdcHelpSource.Count > 0 AndAlso Not IsNothing(AdcHelpSource.Current("scode")) Then
+            Dsc_Srch.fvpCode = AdcHelpSource.Current("scode")
+            Dsc_Srch.fvpDesc = AdcHelpSource.Current("SName")
         End If
         ' MidWay_Enter closes the form, so moving focus here ends the dialog.
         MidWay.Focus()
