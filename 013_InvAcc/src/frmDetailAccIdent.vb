@@ -18,7 +18,7 @@ Partial Public Class frmDetailAccIdent
             If adcdetSource.Position = adcdetSource.Count - 1 Then
                 BindingNavigatorPositionItem.Text = Space(30) & "در حال اضافه كردن طبقه حساب"
             Else
-                BindingNavigatorPositionItem.Text = Space(40) & Str(RecCount) & "ý از ý" & Str(adcdetsource.Count - 1)
+                BindingNavigatorPositionItem.Text = Space(40) & Str(adcdetsource.Position + 1) & "ý از ý" & Str(adcdetsource.Count - 1)
             End If
         Else
             BindingNavigatorPositionItem.Text = ""
@@ -126,7 +126,7 @@ Partial Public Class frmDetailAccIdent
         ' database delete has committed.
         Aband.Commit()
         adcdetsource.RemoveCurrent()
-        RecCount = adcdetsource.Count - 1
+        RecCount = adcdetsource.Count
 
         adcdetsource.MoveNext()
         If adcdetsource.Count = 0 And RecCount > 0 Then
@@ -189,7 +189,6 @@ ErrHand:
     Public Sub OutCall(ByVal PClassCode As Short, ByVal PClassDesc As String)
         txtClassCode.Text = Str(PClassCode)
         ClassDesc.Text = Trim(PClassDesc)
-        Dim frm As New frmDetailClassIdent
-        Me.ShowDialog(frm)
+        Me.ShowDialog()
     End Sub
 End Class
