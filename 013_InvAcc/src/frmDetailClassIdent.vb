@@ -50,7 +50,11 @@ Friend Class frmDetailClassIdent
 			JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly)
 		Else
 			Dim objectn As New frmDetailClass
-			objectn.OutCall(2, AdcDGSource.Current("ClassCode"), AdcDGSource.Current("ClassDesc"), AdcDGSource.Current("ClassType"))
+			If AdcDGSource.Current Is Nothing Then
+				objectn.OutCall(2, Nothing, Nothing, Nothing)
+			Else
+				objectn.OutCall(2, AdcDGSource.Current("ClassCode"), AdcDGSource.Current("ClassDesc"), AdcDGSource.Current("ClassType"))
+			End If
 			objectn.Dispose()
 			AdcDGSource.DataSource = JMPUB.SQLLib.UseX("A_Detailclass", cond, Nothing, "", 0, 200, False, 3600)
 			' The reload may have filled a list that was empty, so the buttons are enabled again.
@@ -98,14 +102,14 @@ Friend Class frmDetailClassIdent
 			AdcDGSource.MoveNext()
 			If AdcDGSource.Count = 0 And RecCount > 0 Then
 				AdcDGSource.Position = RecCount
-			ElseIf RecCount = 0 Then
+			ElseIf AdcDGSource.Count = 0 Then
 				cmdDel.Enabled = False
 				cmdMod.Enabled = False
 			End If
 			Exit Sub
 		End If
 CancelTransaction:
-		MyTransaction.Rollback()
+		If MyTransaction IsNot Nothing Then MyTransaction.Rollback()
 		AdcDGSource.CancelEdit()
 
 		' A result of -547 is treated as a constraint conflict, meaning detail accounts still use
@@ -163,7 +167,7 @@ CancelTransaction:
 		AdcDGSource.DataSource = JMPUB.SQLLib.UseX("A_Detailclass", cond, Nothing, "", 0, 200, False, 3600)
 		' An empty result closes the form instead of showing it.
 		If AdcDGSource.Count = 0 Then
-			Dim Msg As String = "هيچ گروه تفصيلي از جنس " & pClassCode & " تعريف نشده است"
+			Dim Msg As String = "هيچ گروه تفصيلي از جنس " & IIf(pClassCode = 0, pClassCode1, pClassCode) & " تعريف نشده است"
 			JMPUB.Message.Msg(Msg, MsgBoxStyle.OkOnly)
 			Me.Close()
 		Else
@@ -187,7 +191,7 @@ CancelTransaction:
 			If AdcDGSource.Position = AdcDGSource.Count - 1 Then
 				BindingNavigatorPositionItem.Text = Space(20) & "در حال اضافه كردن طبقه حساب"
 			Else
-				BindingNavigatorPositionItem.Text = Space(40) & Str(RecCount) & "ý از ý" & Str(AdcDGSource.Count - 1)
+				BindingNavigatorPositionItem.Text = Space(40) & Str(AdcDGSource.Position + 1) & "ý از ý" & Str(AdcDGSource.Count - 1)
 			End If
 		Else
 			BindingNavigatorPositionItem.Text = ""
