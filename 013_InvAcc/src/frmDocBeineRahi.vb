@@ -107,6 +107,12 @@ Friend Class frmDocBeineRahi
 
 
         If chkRD.Checked Then
+            If CmbSource.SelectedValue Is Nothing Then
+                MsgBox("منبع انتخاب نشده است", MsgBoxStyle.OkOnly, "خطا")
+                okbutton.Enabled = True
+                Cursor = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
             StrExecute = "dbo.Ina_spCloseBeineRahi  '" & txtFinancyear.Text.ToString & "'," &
                          DtoN(mseToDate.Text).ToString & "," &
                          objConnect.SystemCode.ToString & "," &
