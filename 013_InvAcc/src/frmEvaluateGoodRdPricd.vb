@@ -179,7 +179,7 @@ ExitHandler:
 
     Private Sub flxEvaluate_Click(ByVal sender As Object, ByVal EventArgs As System.EventArgs) Handles flxEvaluate.Click
         With flxEvaluate
-            If .Row > 1 Then Exit Sub
+            If .MouseRow > 0 Then Exit Sub
             .ColSort(.Col) = C1.Win.C1FlexGrid.Classic.SortSettings.flexSortGenericAscending
             .Sort = C1.Win.C1FlexGrid.Classic.SortSettings.flexSortUseColSort
             .Refresh()
