@@ -64,7 +64,7 @@ Friend Class frmGRDBchild
 	
 	
 	Private Sub fee_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles fee.Leave
-		price.Text = Val(CStr(Val(fee.Text) * Val(amount.Text)))
+		price.Text = Val(CStr(Val(JMPUB.Tools.PriceUnFormat(fee.Text)) * Val(JMPUB.Tools.PriceUnFormat(amount.Text))))
 	End Sub
 	
 	
@@ -350,7 +350,7 @@ Friend Class frmGRDBchild
 		Dim fvalue1, fvalue2 As Double
 		' A negative ratio leaves amount and price as they were.
 		If Val(unitsratio.Text) >= 0 Then
-			point = InStr(1, ToolTip1.GetToolTip(unitsratio), "*")
+			point = InStr(1, unitsratio.Text, "*")
 			If point > 0 Then
 				fvalue1 = Val(Strings.Left(unitsratio.Text, point - 1))
 				fvalue2 = Val(Strings.Right(unitsratio.Text, Len(unitsratio.Text) - point))
