@@ -57,7 +57,7 @@ Partial Friend Class frmGood
         VGood.BestFitColumns()
 
         Dim R1 As Integer = VGood.LocateByValue("GoodCode", GoodCode.Text)
-        If R1 > 0 Then
+        If R1 >= 0 Then
             VGood.FocusedRowHandle = R1
         End If
 
@@ -124,7 +124,7 @@ Partial Friend Class frmGood
 
     Private Sub cmbCatCode_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbCatCode.Click
         Dim dtrGoodCategory As DataTable
-        dtrGoodCategory = SQLLib.UseX("GoodCategory", "CatCode = '" & Replace(cmbCatCode.SelectedValue.ToString, "'", "''") & "'", Nothing)
+        dtrGoodCategory = SQLLib.UseX("GoodCategory", "CatCode = '" & Replace(CStr(cmbCatCode.SelectedValue), "'", "''") & "'", Nothing)
 
         If dtrGoodCategory.Rows.Count = 0 Then
             Exit Sub
@@ -200,7 +200,7 @@ Partial Friend Class frmGood
 
         If chkBound.CheckState = System.Windows.Forms.CheckState.Checked Then
 
-            adcGoodBNDSource.DataSource = JMPUB.SQLLib.UseX("GoodV", "CatCode = " & cmbCatCode.SelectedValue & " Order By CatCode , GoodCode", Nothing)
+            adcGoodBNDSource.DataSource = JMPUB.SQLLib.UseX("GoodV", "CatCode = '" & Replace(CStr(cmbCatCode.SelectedValue), "'", "''") & "' Order By CatCode , GoodCode", Nothing)
 
         End If
 
@@ -478,7 +478,7 @@ Partial Friend Class frmGood
         Dim dtrGoodGroup As DataTable
 
         If GrpCode.Text <> "" Then
-            dtrGoodGroup = SQLLib.SelectX("select * from GoodGroup where GCode = '" & Replace(Trim(GrpCode.Text), "'", "''") & "' AND  GID NOT IN ( SELECT PGID FROM GoodGroup where PGID = " & GoodGroupId & " )",
+            dtrGoodGroup = SQLLib.SelectX("select * from GoodGroup G where G.GCode = '" & Replace(Trim(GrpCode.Text), "'", "''") & "' AND  NOT EXISTS ( SELECT 1 FROM GoodGroup C where C.PGID = G.GID )",
                                            Nothing, "")
 
             If dtrGoodGroup.Rows.Count = 0 Then
