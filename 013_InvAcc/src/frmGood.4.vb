@@ -71,10 +71,12 @@ Partial Friend Class frmGood
 
         adcGoodCat.MoveFirst()
         cmbCatCode.DisplayMember = "CatName"
-        ' Item(0) needs at least one category row; the non-developer path ensures it by leaving
-        ' above when the list is empty.
-        cmbCatCode.SelectedValue = adcGoodCat.Item(0)("CatCode")
-        CatCode.Text = cmbCatCode.SelectedValue.ToString
+        ' Item(0) needs at least one category row, so the selection is only set when the list
+        ' is not empty.
+        If adcGoodCat.Count > 0 Then
+            cmbCatCode.SelectedValue = adcGoodCat.Item(0)("CatCode")
+            CatCode.Text = cmbCatCode.SelectedValue.ToString
+        End If
         SSTab1.SelectedTab = TabGood
         RepositionFlag = True
         ModFlag = True
@@ -99,11 +101,13 @@ Partial Friend Class frmGood
         Dim dtarGood As DataTable
         Dim stSQL As String
 
-        ' Activated fires each time the form regains focus, so the source list below is reloaded
-        ' and its selection cleared on every activation.
+        ' Activated fires each time the form regains focus, so the source list below is loaded
+        ' and its selection cleared only on the first activation.
         Application.DoEvents()
-        dcmGoodSource.DataSource = JMPUB.SQLLib.SelectX("select id as code ,[description] as [Desc] from I_goodSource")
-        dcmGoodSource.SelectedIndex = -1
+        If dcmGoodSource.DataSource Is Nothing Then
+            dcmGoodSource.DataSource = JMPUB.SQLLib.SelectX("select id as code ,[description] as [Desc] from I_goodSource")
+            dcmGoodSource.SelectedIndex = -1
+        End If
         If chkBound.CheckState = CheckState.Checked Then
             ' FirstFloaded is set in Load and cleared below, so this block runs only on the first
             ' activation after loading.
@@ -131,8 +135,8 @@ Partial Friend Class frmGood
                     cmbCatCode_TextChanged(cmbCatCode, New EventArgs())
 
                     ' The detail label and fields follow the DetailFlag and DetailName of the
-                    ' first allowed category row.
-                    If CBool(dtarGood.Rows(0).Item("DetailFlag")) Then
+                    ' first allowed category row, and are hidden when there is no such row.
+                    If dtarGood.Rows.Count > 0 AndAlso CBool(dtarGood.Rows(0).Item("DetailFlag")) Then
 
                         lblDetailName.Text = "تفصيل " & Trim(CType(dtarGood.Rows(0).Item("DetailName"), String))
                         lblDetailName.Visible = True
