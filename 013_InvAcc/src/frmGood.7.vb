@@ -8,8 +8,8 @@ Partial Friend Class frmGood
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
-    ''' Cursor is reset only if ExportToXlsx returns normally; if it throws, the wait cursor stays
-    ''' on.
+    ''' Cursor is reset whether ExportToXlsx returns normally or throws; a failure is shown in a
+    ''' message box.
     ''' </summary>
     Private Sub CmdExportExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdExportExcel.Click
         Dim objFd As New SaveFileDialog
@@ -26,8 +26,13 @@ Partial Friend Class frmGood
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 FileName = .FileName
                 Cursor = Cursors.WaitCursor
-                Me.GridGood.ExportToXlsx(FileName)
-                Cursor = Cursors.Default
+                Try
+                    Me.GridGood.ExportToXlsx(FileName)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                Finally
+                    Cursor = Cursors.Default
+                End Try
             End If
         End With
         objFd.Dispose()
@@ -73,7 +78,7 @@ Partial Friend Class frmGood
         If GoodName.Text <> "" And Me.adcGoodBNDSource.Count > 0 Then
             With Me.CommonDialog1Open
                 .Filter = "Pictures(*.JPG)|*.JPG"
-                .ShowDialog()
+                If .ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
                 FileInsert = .FileName
             End With
             ' InsertPicure returns at once when FileInsert is empty. The picture is then reloaded
@@ -88,6 +93,7 @@ Partial Friend Class frmGood
         Dim Ds As DataTable
         Dim tmpStream As FileStream
         Dim PicBuffer As Byte()
+        Dim srcImage As System.Drawing.Image
 
         On Error GoTo HandlErr
 
@@ -100,7 +106,10 @@ Partial Friend Class frmGood
             ' fixed, so every call reuses one path.
             tmpStream = File.Create(My.Computer.FileSystem.SpecialDirectories.Temp & "\PerImageTemp", PicBuffer.Length, FileOptions.DeleteOnClose)
             tmpStream.Write(PicBuffer, 0, PicBuffer.Length)
-            Me.GoodImage.Image = System.Drawing.Image.FromStream(tmpStream)
+            tmpStream.Position = 0
+            srcImage = System.Drawing.Image.FromStream(tmpStream)
+            Me.GoodImage.Image = New Bitmap(srcImage)
+            srcImage.Dispose()
             tmpStream.Close()
         Else
             Me.GoodImage.Image = Nothing
@@ -109,6 +118,7 @@ Partial Friend Class frmGood
         Exit Sub
 HandlErr:
         MsgBox(Err.Description)
+        If tmpStream IsNot Nothing Then tmpStream.Close()
     End Sub
 
 
