@@ -19,8 +19,8 @@ Partial Public Class frmGoodInOut
 
 
     Private Sub fullBaseRetrieve(ByRef txtBaseYear As String, ByRef txtBaseNo As String)
-        ' Any runtime error jumps to the end of the method with no message. Rows filled so far
-        ' stay in the grid.
+        ' Any runtime error jumps to the end of the method, which shows the error message. Rows
+        ' filled so far stay in the grid.
         On Error GoTo OnError
         Dim varCount As Short
         Dim rsBaseFB As DataTable
@@ -96,6 +96,7 @@ Partial Public Class frmGoodInOut
                 varCount = vsfGoodList.Rows - 1
             Else
                 varCount = vsfGoodList.Rows
+                .Rows = .Rows + 1
             End If
             For Each rsParent As DataRow In rsBaseFB.Rows
                 'cur: datatypeedition
@@ -223,6 +224,8 @@ Partial Public Class frmGoodInOut
 
         '*********************************************************
 OnError:
+        Me.Cursor = Cursors.Default
+        MsgBox(Err.Description)
     End Sub
 
     Private Sub tempDocNo_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tempDocNo.TextChanged
