@@ -8,12 +8,16 @@ Partial Public Class frmGoodInOut
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub BuildGoodSubsCode()
+        BuildGoodSubsCode(vsfGoodList.Row)
+    End Sub
+
+    Private Sub BuildGoodSubsCode(ByVal GoodRow As Integer)
         Dim Myrs As DataTable
         Dim Com As String
 
         vsfGoodList.ColComboList(27) = ""
 
-        Myrs = SQLLib.UseX("GoodSubsV", "GoodCode = '" & Replace(vsfGoodList.TextMatrix(vsfGoodList.Row, 5), "'", "''") & "'", Nothing, "", 0, 200, False, 3600)
+        Myrs = SQLLib.UseX("GoodSubsV", "GoodCode = '" & Replace(vsfGoodList.TextMatrix(GoodRow, 5), "'", "''") & "'", Nothing, "", 0, 200, False, 3600)
 
         If Myrs.Rows.Count > 0 Then
             Com = Myrs.Rows(0).Item("GoodCode") & vbTab & " " & vbTab & 1
@@ -22,7 +26,7 @@ Partial Public Class frmGoodInOut
             Next
 
 
-            vsfGoodList.TextMatrix(vsfGoodList.Row, 27) = Com
+            vsfGoodList.TextMatrix(GoodRow, 27) = Com
 
             Myrs.Dispose()
         End If
@@ -48,6 +52,7 @@ Partial Public Class frmGoodInOut
                             .TextMatrix(eventArgs.OldRange.r1, 5) <> "") And (Val(.TextMatrix(eventArgs.OldRange.r1, 13)) <= 0) Then
                             MsgBox("مقدار را وارد كنيد.")
                             eventArgs.Cancel = True
+                            Exit Sub
                         End If
 
                     End If
@@ -91,7 +96,7 @@ Partial Public Class frmGoodInOut
                 vsfGoodList.ColumnCollection(4).ComboList = ""
             End If
 
-            If eventArgs.NewRange.c1 = 5 Then BuildGoodSubsCode()
+            If eventArgs.NewRange.c1 = 5 Then BuildGoodSubsCode(eventArgs.NewRange.r1)
 
             If eventArgs.NewRange.c1 = 5 And rsCurRecDlvType.Rows(0).Item("BaseFlag") And rsCurRecDlvType.Rows(0).Item("BIReterive") And vsfGoodList.TextMatrix(eventArgs.NewRange.r1, 27) <> "" Then
                 vsfGoodList.ColComboList(5) = vsfGoodList.TextMatrix(eventArgs.NewRange.r1, 27)
@@ -241,8 +246,7 @@ ErrHandler:
                 BaseYear.Text <> "" And RDBaseNo.Text <> "" Then
             Com = Com & " , BaseNo , BaseTypeNo , BaseYear "
             Values = Values & " , " & SqlNumber(RDBaseNo.Text) & " , " & rsCurRecDlvType.Rows(0).Item("BaseTypeNo") & " , " & SqlNumber(BaseYear.Text)
-        End If
-        If rsCurRecDlvType.Rows(0).Item("BaseFlag") _
+        ElseIf rsCurRecDlvType.Rows(0).Item("BaseFlag") _
             And rsCurRecDlvType.Rows(0).Item("BaseTypeClass") < 3 _
             And BaseYear.Text <> "" And RDBaseNo.Text <> "" And
             BaseInv.Text <> "" Then
