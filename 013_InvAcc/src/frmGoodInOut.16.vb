@@ -262,6 +262,7 @@ ErrHand:
             Dim r As Integer
             Dim c As Integer
             If eventArgs.KeyCode = Keys.P Then
+                RemoveHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
                 AddHandler PrintDocument1.PrintPage, AddressOf OnPrintPage
                 With PageSetupDialog1
                     .Document = PrintDocument1
