@@ -231,7 +231,7 @@ Partial Public Class frmGoodInOut
             MoveHandle(CInt(e.KeyCode))
         End If
         If e.KeyCode = Keys.F2 Then
-            Dim myTxt As TextBox = CType(sender, TextBox)
+            Dim myTxt As TextBox = TryCast(sender, TextBox)
             If myTxt Is Nothing Then Exit Sub
             If myTxt.Name = "txtPrjDetailCode" Then
                 Dsc_Srch.DscSrch(cdtlev, txtPrjDetailCode, txtPrjDetailDesc, CallTypeEnum.Normal, "", enmSystemCode.None, 0, 0, DevTools.DataLoadType.Common)
@@ -265,6 +265,7 @@ Partial Public Class frmGoodInOut
 
     Private Sub CmdBarcodePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdBarcodePrint.Click
 
+        RemoveHandler Me.PrintDocument1.PrintPage, AddressOf OnPrintPage
         AddHandler Me.PrintDocument1.PrintPage, AddressOf OnPrintPage
         With PageSetupDialog1
             .Document = Me.PrintDocument1
