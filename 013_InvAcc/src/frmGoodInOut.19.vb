@@ -30,6 +30,7 @@ Partial Public Class frmGoodInOut
         BrCodeControl.HorizontalTextAlignment = DevExpress.Utils.HorzAlignment.Center
         BrCodeControl.DrawToBitmap(bmp, e.PageBounds)
         e.Graphics.DrawImage(bmp, e.PageBounds)
+        bmp.Dispose()
         ' Each print job prints exactly one label page.
         e.HasMorePages = False
     End Sub
@@ -184,14 +185,12 @@ Partial Public Class frmGoodInOut
         dcmInvCode.DataSource = Invs
 
         On Error Resume Next
-        If pShowDialog Then
-            ShowDialog()
-        Else
+        If Not pShowDialog Then
             Show(OwnerForm)
         End If
         On Error GoTo 0
         If pRDNo > 0 Then
-            cond = " RDType = " & varRdType & " And FinancYear = " & pFinancYear & " And RDNo = " & pRDNo & " And InvCOde = " & pInvCode
+            cond = " RDType = " & varRdType & " And FinancYear = '" & mseFinancYear.Text.Replace("'", "''") & "' And RDNo = " & pRDNo & " And InvCOde = " & pInvCode
             ObjTblGoodRecDlv = SQLLib.UseX("GoodRecDlvH", cond)
             ' A missing document is reported, and the form closes before anything else is loaded.
             If ObjTblGoodRecDlv.Rows.Count = 0 Then
@@ -218,6 +217,12 @@ Partial Public Class frmGoodInOut
         ' To Save Doc As
         tlbMain.Items("TlbSaveAs").Visible = True
         tlbMain.Items("TlbSaveAs").Enabled = True
+
+        If pShowDialog Then
+            On Error Resume Next
+            ShowDialog()
+            On Error GoTo 0
+        End If
 
     End Sub
     ''' <summary>
@@ -435,7 +440,7 @@ Partial Public Class frmGoodInOut
         Dim sb As New Text.StringBuilder()
         While rowIdx < CopyData.Count
             'For checking if the row is empty
-            If CopyData(rowIdx)(5).Trim <> "" Then sb.AppendLine(String.Join(vbTab, CopyData(rowIdx)))
+            If CopyData(rowIdx)(4).Trim <> "" Then sb.AppendLine(String.Join(vbTab, CopyData(rowIdx)))
             rowIdx = rowIdx + 1
         End While
 
