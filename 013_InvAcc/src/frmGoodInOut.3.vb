@@ -39,9 +39,11 @@ Partial Public Class frmGoodInOut
 
             outcall(CallTypeEnum.callmod, varRdType1, vBackFlag, varfinancyear, varNo, varInvCode,  , POwnedForm)
             ' Acts as if Enter was pressed in the number box, after outcall has set the mode and
-            ' keys and before the form is shown.
-            mseRDNo_KeyDown(mseRDNo, New System.Windows.Forms.KeyEventArgs(Keys.Enter))
-            Me.Show(POwnedForm)
+            ' keys, only when outcall has not already loaded and shown the form.
+            If Not Me.Visible Then
+                mseRDNo_KeyDown(mseRDNo, New System.Windows.Forms.KeyEventArgs(Keys.Enter))
+                Me.Show(POwnedForm)
+            End If
         End If
 L0:
     End Sub
