@@ -78,7 +78,7 @@ Partial Public Class frmGoodInOut
                 Else
                     collock(7) = True
                     collock(8) = True
-
+                    tlbMain.Items("TlbBatchGen").Visible = False
 
                 End If
                 collock(9) = True
@@ -89,6 +89,7 @@ Partial Public Class frmGoodInOut
                 vsfGoodList.ColHidden(8) = True
                 vsfGoodList.ColHidden(9) = True
                 vsfGoodList.ColumnCollection("Amount").Format = "#,###.###"
+                tlbMain.Items("TlbBatchGen").Visible = False
             End If
 
             If .Rows(0).Item("BaseFlag") Then
