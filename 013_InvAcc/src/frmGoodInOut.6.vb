@@ -178,6 +178,7 @@ Errorhandler:
         Dim i As Integer
         Dim tmpTable As DataTable
         Dim mysql As String
+        Dim tmpMainFilter As String = mainFilter
         Me.Cursor = Cursors.WaitCursor
         If activefilter And Me.Tag IsNot Nothing Then
 
@@ -202,6 +203,7 @@ Errorhandler:
             mainFilter = mainFilter & " And GoodRecDlvH.FinancYear = '" & Replace(mseFinancYear.Text, "'", "''") & "' "
             mysql = mainFilter
         End If
+        mainFilter = tmpMainFilter
 
         adcRDNo.DataSource = SQLLib.SelectX(mysql)
 
@@ -255,6 +257,7 @@ Errorhandler:
         Dim i As Integer
         Dim tmpTable As DataTable
         Dim mysql As String
+        Dim tmpMainFilter As String = mainFilter
         Me.Cursor = Cursors.WaitCursor
 
         If activefilter And Me.Tag IsNot Nothing Then
@@ -280,6 +283,7 @@ Errorhandler:
 
             mysql = mainFilter
         End If
+        mainFilter = tmpMainFilter
 
         adcRDNo.DataSource = SQLLib.SelectX(mysql)
 
