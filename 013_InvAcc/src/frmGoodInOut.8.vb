@@ -24,7 +24,7 @@ Partial Public Class frmGoodInOut
             If .Position = .Count - 1 Then
                 ' The box gets one past the current RDNo, right-aligned to six characters. For
                 ' example, 41 gives four spaces then 42.
-                mseRDNo.Text = Space(6 - Len(.Current("RDNo") + 1)) & .Current("RDNo") + 1
+                mseRDNo.Text = Space(6 - Len(CStr(.Current("RDNo") + 1))) & .Current("RDNo") + 1
                 mseRDNo_KeyDown(mseRDNo, New KeyEventArgs(Keys.Enter))
             End If
         End With
