@@ -95,12 +95,14 @@ Partial Public Class frmGoodInOut
                     Dim Sql As String
                     For i As Integer = 1 To vsfGoodList.Rows - 1
                         If vsfGoodList.TextMatrix(i, 5).Trim <> "" Then
-                            ' FindRow returns the first row from FixedRows down whose good code
-                            ' equals this row's. When that is another row that already has a batch
-                            ' number, this row takes that number plus one and no query is run. For
-                            ' example, if the first row of a good got batch 5, a later row of the
-                            ' same good gets 6.
-                            Dim rr As Integer = CType(vsfGoodList, C1FlexGridBase).FindRow(vsfGoodList.TextMatrix(i, 5), vsfGoodList.FixedRows, 5, False)
+                            ' rr is the nearest earlier row whose good code equals this row's.
+                            ' When that row already has a batch number, this row takes that
+                            ' number plus one and no query is run. For example, if the first row
+                            ' of a good got batch 5, the next rows of the same good get 6, 7, ...
+                            Dim rr As Integer = -1
+                            For j As Integer = i - 1 To vsfGoodList.FixedRows Step -1
+                                If String.Compare(vsfGoodList.TextMatrix(j, 5), vsfGoodList.TextMatrix(i, 5), True) = 0 Then rr = j : Exit For
+                            Next
                             If rr > 0 And rr <> i And vsfGoodList.TextMatrix(rr, 7) <> "" Then
                                 vsfGoodList.TextMatrix(i, 7) = Val(vsfGoodList.TextMatrix(rr, 7)) + 1
                                 vsfGoodList.TextMatrix(i, 8) = objYear.Financyear
@@ -241,8 +243,9 @@ GoodInOutDelErr:
     End Sub
 
     Public Function BaseCompAmountInForm(ByVal fy As Int16, ByVal BaseNo As Integer, _
-                                   ByVal ItemRow As Int16, ByVal Row As Int16) As Integer
+                                   ByVal ItemRow As Int16, ByVal Row As Int16) As Double
         Dim i As Int16
+        Dim total As Double = 0
         BaseCompAmountInForm = 0
         ' The sum skips the row being edited, so it returns only the quantity that other rows
         ' already draw from the same base document item. For example, if rows 2 and 5 take 10 and
@@ -251,10 +254,11 @@ GoodInOutDelErr:
             If i = Row Then Continue For
             If vsfGoodList.ValueMatrix(i, 2) = fy And _
             vsfGoodList.ValueMatrix(i, 3) = BaseNo And vsfGoodList.ValueMatrix(i, 4) = ItemRow Then
-                ' CInt rounds the running total to a whole number at every step.
-                BaseCompAmountInForm = CInt(BaseCompAmountInForm + vsfGoodList.ValueMatrix(i, 13))
+                ' The running total keeps its fractions.
+                total = total + vsfGoodList.ValueMatrix(i, 13)
             End If
         Next
+        BaseCompAmountInForm = total
     End Function
 
 End Class
