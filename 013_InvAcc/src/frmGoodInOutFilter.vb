@@ -63,6 +63,8 @@ Friend Class frmGoodInOutFilter
                 End If
             End If
 
+            If Mid(.DetailFilter, 1, 5) = " AND " Then .DetailFilter = Mid(.DetailFilter, 6)
+
             Me.Hide()
         End With
     End Sub
