@@ -225,7 +225,7 @@ Partial Friend Class frmGood
 
         ' This overwrites Pub1.cond, which GoodCode_Valid also uses. Setting the filter narrows
         ' adcGoodCat for the count check.
-        Pub1.cond = " CatCode = '" & CatCode.Text & "'"
+        Pub1.cond = " CatCode = '" & Replace(CatCode.Text, "'", "''") & "'"
         adcGoodCat.Filter = Pub1.cond
 
         If adcGoodCat.Count = 0 Then
