@@ -403,8 +403,15 @@ L0:
 
         Dim sheetnames As String()
         ' Only the first sheet of the workbook is read.
-        sheetnames = fglist.LoadExcelSheetNames(File1)
-        fglist.LoadExcel(File1, sheetnames(0), 128)
+        Try
+            sheetnames = fglist.LoadExcelSheetNames(File1)
+            fglist.LoadExcel(File1, sheetnames(0), 128)
+        Catch ex As Exception
+            MsgBox("داده ها با یکدیگر همخوانی ندارند لطفا فایل صحیح فراخوانی شود")
+            GroupBox1.Enabled = True
+            Cursor = System.Windows.Forms.Cursors.Default
+            Exit Sub
+        End Try
 
         Dim ColIndex As Integer = -1
         Dim X As Integer
@@ -412,7 +419,7 @@ L0:
             ' This finds which sheet column holds RD_UID by searching for the first grid row's
             ' RD_UID in every column. Row 0 is excluded by the > 0 test. If several columns match,
             ' the last one wins.
-            row = fglist.FindRowRegex(JMPUB.Tools.PriceFormat(CStr(GridRDView.GetRowCellValue(0, "RD_UID"))), 0, X, False)
+            row = fglist.FindRowRegex("^" & System.Text.RegularExpressions.Regex.Escape(JMPUB.Tools.PriceFormat(CStr(GridRDView.GetRowCellValue(0, "RD_UID")))) & "$", 0, X, False)
             If row > 0 Then ColIndex = X
         Next
         If ColIndex = -1 Then
@@ -426,7 +433,7 @@ L0:
         row = -1
         For X = 0 To ((GridRDView.RowCount - 1))
             ' Rows whose RD_UID is not found in the sheet keep Null in the three New columns.
-            row = fglist.FindRowRegex(JMPUB.Tools.PriceFormat(CStr(GridRDView.GetRowCellValue(X, "RD_UID"))), 0, ColIndex, False)
+            row = fglist.FindRowRegex("^" & System.Text.RegularExpressions.Regex.Escape(JMPUB.Tools.PriceFormat(CStr(GridRDView.GetRowCellValue(X, "RD_UID")))) & "$", 0, ColIndex, False)
             If row > 0 Then
                 ' The sheet's last three columns are read as NewAmount, NewFee and NewPrice, in
                 ' that order, matching the grid's last three columns. This is why the user is
@@ -525,11 +532,11 @@ L0:
             End If
         End If
 
-        ' On the first row of a new good, the previous row holds the last good's final StockPrice.
+        ' On the last row of a good, this row holds the good's final StockPrice.
         ' A residue outside -10..10 paints this row red on every column, overriding the pink and
         ' green above. For example, 25 turns it red, while 8 or -10 leaves it unchanged.
-        If GridRDView.GetRowCellValue(e.RowHandle, "GoodCode") <> GridRDView.GetRowCellValue(e.RowHandle - 1, "GoodCode") Then
-            If GridRDView.GetRowCellValue(e.RowHandle - 1, "StockPrice") > 10 Or GridRDView.GetRowCellValue(e.RowHandle - 1, "StockPrice") < -10 Then
+        If Not GridRDView.IsValidRowHandle(e.RowHandle + 1) OrElse GridRDView.GetRowCellValue(e.RowHandle, "GoodCode") <> GridRDView.GetRowCellValue(e.RowHandle + 1, "GoodCode") Then
+            If GridRDView.GetRowCellValue(e.RowHandle, "StockPrice") > 10 Or GridRDView.GetRowCellValue(e.RowHandle, "StockPrice") < -10 Then
                 e.Appearance.BackColor = System.Drawing.Color.Red
                 e.Appearance.BackColor2 = System.Drawing.Color.LavenderBlush
             End If
