@@ -36,8 +36,8 @@ Friend Class frmGoodStock
                 adcRepSource.DataSource = New DataTable
                 adcRepSource.DataSource.Load(drGoodList)
                 AddDataBindingcontrol()
-                drGoodList.Close()
             End If
+            drGoodList.Close()
 
         Else
 
@@ -47,8 +47,8 @@ Friend Class frmGoodStock
                 adcRepSource.DataSource = New DataTable
                 adcRepSource.DataSource.Load(drGoodList)
                 adcRepSource.ResetBindings(False)
-                drGoodList.Close()
             End If
+            drGoodList.Close()
 
         End If
         Cursor = Cursors.Default
