@@ -39,7 +39,7 @@ Friend Class frmInvVerify_DelRecDlv
 
         '1399/06/13
         'open the invverify
-        rs = UseX("I_InvVerify", "FinancYear = '" & txtFinancYear.Text & "' AND Month = " & Month_Renamed.SelectedIndex + 1 & " AND InvCode = " & DataCombo1.SelectedValue, Nothing, " ToDate Desc", 0, 200, False, 3600)
+        rs = UseX("I_InvVerify", "FinancYear = '" & Replace(txtFinancYear.Text, "'", "''") & "' AND Month = " & Month_Renamed.SelectedIndex + 1 & " AND InvCode = " & DataCombo1.SelectedValue, Nothing, " ToDate Desc", 0, 200, False, 3600)
         'tedade satre ya in chrkht dar jadvle inVerify ra peida mikonam
         If rs.Rows.Count > 0 Then
             '   check paian tarikh
@@ -101,7 +101,7 @@ Friend Class frmInvVerify_DelRecDlv
 
 
             '-------------- delete 
-            result = ExecuteX("I_spInvVerifyRDdelete '" & txtFinancYear.Text & " ' , " & Month_Renamed.SelectedIndex + 1 & " ," & DataCombo1.SelectedValue, False, 0, False, True, 0, mTrn)
+            result = ExecuteX("I_spInvVerifyRDdelete '" & Replace(txtFinancYear.Text, "'", "''") & " ' , " & Month_Renamed.SelectedIndex + 1 & " ," & DataCombo1.SelectedValue, False, 0, False, True, 0, mTrn)
             ' A negative result means the procedure failed. Jumping to Exit_Err rolls back every
             ' delete it made.
             If result < 0 Then
