@@ -157,6 +157,7 @@ Friend Class frmInvVerify_Generate
 		If Not SaveFG("I_InvVerify", fgList, SaveStrNames, SaveStrValues, "GoodCode", "TagNo", "CountFlag", OwnTrans:=myTrans) Then
 			MsgBox("براي اين كالا ها تگ صادر شده است ")
 			Me.Cursor = Cursors.Default
+			myTrans.Rollback()
 			Exit Sub
 		End If
 
@@ -478,7 +479,10 @@ L1:
 
 					' A negative result goes to L1, which reports the failure; the function then
 					' returns False and cmdSave rolls back.
-					If SQLLib.ExecuteX(SaveStr, False, 200, False, True, i + 1, OwnTrans) < 0 Then GoTo L1
+					If SQLLib.ExecuteX(SaveStr, False, 200, False, True, i + 1, OwnTrans) < 0 Then
+						fgList.Redraw = Classic.RedrawSettings.flexRDDirect
+						GoTo L1
+					End If
 				End If
 
 				LastGoodCode = .Item(Indx, clGoodCode).ToString
@@ -657,11 +661,11 @@ L1:
 
         rpField.TextMatrix(4, 13) = Trim(GoodCode_)
         rpField.TextMatrix(4, 4) = Trim(GoodCode_)
-        rpField.TextMatrix(4, 14) = rpField.TextMatrix(3, COL_PERSIAN_NAME) & " " & Trim(GoodCode_)
+        rpField.TextMatrix(4, 14) = rpField.TextMatrix(4, COL_PERSIAN_NAME) & " " & Trim(GoodCode_)
 
         rpField.TextMatrix(5, 13) = CStr(BatchFlag_)
         rpField.TextMatrix(5, 4) = CStr(BatchFlag_)
-        rpField.TextMatrix(5, 14) = rpField.TextMatrix(3, COL_PERSIAN_NAME) & " " & CStr(BatchFlag_)
+        rpField.TextMatrix(5, 14) = rpField.TextMatrix(5, COL_PERSIAN_NAME) & " " & CStr(BatchFlag_)
 
         rpField.Cell(Classic.CellPropertySettings.flexcpFontBold, 1, 0, 3, rpField.Cols - 1) = True
 
@@ -721,6 +725,7 @@ L1:
         If cmbInv.SelectedIndex = -1 Then
             MsgBox("انبار را انتخاب كنيد.")
             txtFilter.Text = ""
+            Me.Cursor = System.Windows.Forms.Cursors.Default
         Else
             CreateFilter()
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -752,8 +757,8 @@ L1:
                 rs_ = SQLLib.SelectX("Select * From GoodStock Where GoodCode=" & SqlText(fgList.TextMatrix(e.Row, 2)) & " AND  BatchNo = " & SqlText(fgList.TextMatrix(e.Row, 9)) & " AND BatchYear=" & SqlText(fgList.TextMatrix(e.Row, 10)), Nothing, "", True, 0, 200, False, False, 3600)
                 If rs_.Rows.Count = 0 Then
                     If MsgBox(" کالای " & fgList.TextMatrix(e.Row, 2) & " بچ " & fgList.TextMatrix(e.Row, 9) & " در سیستم نه گردش داشته نه موجودی آیا تگ صادر گردد ؟", MsgBoxStyle.YesNo, "توجه") = MsgBoxResult.No Then
-                        fgList.RemoveItem(e.Row)
                         fgList.Item(e.Row, 12) = True
+                        fgList.RemoveItem(e.Row)
                         e.Cancel = True
                         Exit Sub
                     Else
@@ -949,6 +954,7 @@ L1:
                 If (fgList.TextMatrix(row1, 2) = fgList.TextMatrix(indx, 2) AndAlso fgList.TextMatrix(row1, 9) = fgList.TextMatrix(indx, 9)) And fgList.TextMatrix(row1, 10) = fgList.TextMatrix(indx, 10) Then
                     MsgBox("اين کالا با این شماره بچ تكراري است ", MsgBoxStyle.OkOnly, "خطا")
                     fgList.Rows = fgList.Rows - 1
+                    fgList.Redraw = Classic.RedrawSettings.flexRDDirect
                     Exit Sub
                 End If
             Next indx
