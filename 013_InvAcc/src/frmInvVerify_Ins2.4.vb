@@ -83,7 +83,7 @@ Partial Friend Class frmInvVerify_Ins2
                         ' The row's AmountMode is kept in RowData, with null stored as 0.
                         .RowData(i) = NullCheck(adcInvVerifySource.Current("AmountMode"), 0)
 
-                        If adcInvVerifySource.Current("AmountMode") > 0 Then
+                        If NullCheck(adcInvVerifySource.Current("AmountMode"), 0) > 0 Then
                             ' AmountMode 1 to 3 picks the count in force by offset from the first
                             ' amount column, so the first, second and third amount columns must
                             ' stay adjacent and in that order. For example, AmountMode 2 colours
@@ -174,17 +174,17 @@ Partial Friend Class frmInvVerify_Ins2
 
                 End If
 
-                ' This removes the bottom row when it has no GoodCode.
-                If fgList.TextMatrix(fgList.BottomRow, clGoodCode) = "" Then
-                    fgList.RemoveItem(fgList.BottomRow)
-                End If
-
                 ' Merging on GoodCode and GoodName shows an item's consecutive rows as one cell.
                 ' It depends on the ORDER BY GoodCode.
                 .AllowMerging = AllowMergingEnum.Free
                 .ColumnCollection(clGoodCode).AllowMerging = True
                 .ColumnCollection(clGoodName).AllowMerging = True
 
+            End If
+
+            ' This removes the last row when it has no GoodCode.
+            If fgList.TextMatrix(fgList.Rows - 1, clGoodCode) = "" Then
+                fgList.RemoveItem(fgList.Rows - 1)
             End If
 
             .Redraw = RedrawSettings.flexRDDirect
@@ -204,6 +204,7 @@ Err_Renamed:
         End If
         PushErr("CmdSave: Can't Complete The Operations!", iEC)
         DevTools.QueryErrors(False)
+        fgList.Redraw = RedrawSettings.flexRDDirect
         Cursor = Cursors.Default
     End Sub
 
