@@ -116,7 +116,7 @@ Partial Friend Class frmInvVerify_Ins2
                 Dim i As Integer = fgList.FindRow(.TextMatrix(e.Row, clGoodCode), 0, clGoodCode, False, True)
                 Dim j As Integer = i
                 Dim Sum As Double = 0
-                Do While .TextMatrix(i, clGoodCode) = .TextMatrix(j, clGoodCode) And j < .Rows - 1
+                Do While j < .Rows AndAlso .TextMatrix(i, clGoodCode) = .TextMatrix(j, clGoodCode)
                     Sum = Sum + .ValueMatrix(j, clFirstFaulty)
                     j = j + 1
                 Loop
@@ -127,7 +127,7 @@ Partial Friend Class frmInvVerify_Ins2
                 Dim i As Integer = fgList.FindRow(.TextMatrix(e.Row, clGoodCode), 0, clGoodCode, False, True)
                 Dim j As Integer = i
                 Dim Sum As Double = 0
-                Do While .TextMatrix(i, clGoodCode) = .TextMatrix(j, clGoodCode) And j < .Rows - 1
+                Do While j < .Rows AndAlso .TextMatrix(i, clGoodCode) = .TextMatrix(j, clGoodCode)
                     Sum = Sum + .ValueMatrix(j, clSecondFaulty)
                     j = j + 1
                 Loop
@@ -138,7 +138,7 @@ Partial Friend Class frmInvVerify_Ins2
                 Dim i As Integer = fgList.FindRow(.TextMatrix(e.Row, clGoodCode), 0, clGoodCode, False, True)
                 Dim j As Integer = i
                 Dim Sum As Double = 0
-                Do While .TextMatrix(i, clGoodCode) = .TextMatrix(j, clGoodCode) And j < .Rows - 1
+                Do While j < .Rows AndAlso .TextMatrix(i, clGoodCode) = .TextMatrix(j, clGoodCode)
                     Sum = Sum + .ValueMatrix(j, clThirdFaulty)
                     j = j + 1
                 Loop
