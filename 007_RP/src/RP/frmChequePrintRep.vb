@@ -152,7 +152,7 @@ Partial Public Class frmChequePrintRep
                 .ColumnCollection(3).Name = "sarresid"
                 .ColumnCollection(4).Name = "havale"
                 .ColumnCollection(5).Name = "state"
-                .ColumnCollection(1).Caption = "ردیف"
+                .ColumnCollection(0).Caption = "ردیف"
                 .ColumnCollection(1).Caption = "تاریخ ثبت"
                 .ColumnCollection(2).Caption = "مبلغ"
                 .ColumnCollection(3).Caption = "سررسید"
