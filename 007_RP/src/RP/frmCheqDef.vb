@@ -60,7 +60,7 @@ Friend Class frmCheqDef
                 fgList.Refresh()
             Case 4
                 ' The row is only hidden and flagged. The delete happens on save, and Save_Form
-                ' still validates hidden rows like any other row.
+                ' skips validating hidden rows that were never stored.
                 fgList.RowHidden(fgList.Row) = True
                 fgList.TextMatrix(fgList.Row, clFlag) = "DELETE"
 
@@ -75,20 +75,20 @@ Friend Class frmCheqDef
         For i = 1 To fgList.Rows - 1
 
             ' A stored series that already has cheques in RecPay within CheqNo through CheqNo +
-            ' PCount cannot be deleted or edited. For example, CheqNo 100 with PCount 25 checks
-            ' 100 to 125.
+            ' PCount - 1 cannot be deleted or edited. For example, CheqNo 100 with PCount 25 checks
+            ' 100 to 124.
             If (fgList.TextMatrix(i, clFlag) = "DELETE" And fgList.TextMatrix(i, clCheqID) <> "") Or fgList.TextMatrix(i, clFlag) = "EDIT" And fgList.TextMatrix(i, clCheqID) <> "" Then
 
                         Dim A1 As DataTable = SQLLib.SelectX("SELECT R.CheqNo,( ' شماره ' + STR(R.ReceiveNo) + ' در سال ' + FinancYear + ' سررسیدچک ' + StrCheqDate) AS RecieveS " & _
                                            "  FROM dbo.ChequeSerials CS INNER JOIN dbo.RecPay R ON  CS.DetailCode2 = R.DetailCode2 AND CS.DevID = R.DevID" & _
-                                           " WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, clCheqNo)) & " AND " & SqlNumber(fgList.Item(i, clCheqNo)) & " + " & SqlNumber(fgList.Item(i, clPCount)) & ")  AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, clDetailCode2)))
+                                           " WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, clCheqNo)) & " AND " & SqlNumber(fgList.Item(i, clCheqNo)) & " + " & SqlNumber(fgList.Item(i, clPCount)) & " - 1)  AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, clDetailCode2)))
                         If A1.Rows.Count > 0 Then
                             Dim strm As String = ""
                             strm = strm & " حذف یا اصلاح دسته چک فوق به علت ثبت چک های ذیل و استفاده آنها امکان پذیر نمی باشد"
                             Dim Frm As New frmOrderTest
                             Frm.Outcal(4, "", "", "چک های ثبت شده دسته چک", strm, "SELECT R.CheqNo as pcode,( ' شماره ' + STR(R.ReceiveNo) + ' در سال ' + FinancYear + ' سررسیدچک ' + StrCheqDate) AS PName  " & _
                                            " FROM dbo.ChequeSerials CS INNER JOIN dbo.RecPay R ON  CS.DetailCode2 = R.DetailCode2 AND CS.DevID = R.DevID" & _
-                                           " WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, clCheqNo)) & " AND " & SqlNumber(fgList.Item(i, clCheqNo)) & " + " & SqlNumber(fgList.Item(i, clPCount)) & ") " & _
+                                           " WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, clCheqNo)) & " AND " & SqlNumber(fgList.Item(i, clCheqNo)) & " + " & SqlNumber(fgList.Item(i, clPCount)) & " - 1) " & _
                                            " AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, clDetailCode2)))
                             ' The whole save is abandoned and the grid is reloaded, so every
                             ' pending ADD, EDIT and DELETE in the grid is discarded, not just this
@@ -100,27 +100,31 @@ Friend Class frmCheqDef
 
         Next i
 
-        ' Each row commits in its own transaction inside this loop. If validation stops at a later
-        ' row, the earlier rows are already written.
+        ' Every row is validated first; each row then commits in its own transaction in the
+        ' second loop.
         For i = 1 To fgList.Rows - 1
+            If fgList.TextMatrix(i, clFlag) = "DELETE" And fgList.TextMatrix(i, clCheqID) = "" Then Continue For
             If Not IsInt(fgList.Item(i, clDetailCode2)) Then
                 Dim Msg1 As String = "بانک صحیح واردگردد"
                 Msg(Msg1, vbOKOnly)
+                fgList.Row = i
                 fgList.Col = clDetailName2
                 fgList.EditCell()
                 Exit Sub
             End If
             ' Both the count and the first cheque number must be whole numbers other than zero.
-            If Not IsInt(fgList.Item(i, clPCount)) Or fgList.Item(i, clPCount) = 0 Then
+            If Not IsInt(fgList.Item(i, clPCount)) OrElse fgList.Item(i, clPCount) = 0 Then
                 Dim Msg1 As String = "تعداد چک دسته چک صحیح واردگردد"
                 Msg(Msg1, vbOKOnly)
+                fgList.Row = i
                 fgList.Col = clPCount
                 fgList.EditCell()
                 Exit Sub
             End If
-            If Not IsInt(fgList.Item(i, clCheqNo)) Or fgList.Item(i, clCheqNo) = 0 Then
+            If Not IsInt(fgList.Item(i, clCheqNo)) OrElse fgList.Item(i, clCheqNo) = 0 Then
                 Dim Msg1 As String = "شماره اولین چک صحیح واردگردد"
                 Msg(Msg1, vbOKOnly)
+                fgList.Row = i
                 fgList.Col = clCheqNo
                 fgList.EditCell()
                 Exit Sub
@@ -128,6 +132,7 @@ Friend Class frmCheqDef
             If DtoN(fgList.Item(i, clBeginingAccount)) < 0 Then
                 Dim Msg1 As String = " تاریخ افتتاح حساب صحیح وارد گردد"
                 Msg(Msg1, vbOKOnly)
+                fgList.Row = i
                 fgList.Col = clBeginingAccount
                 fgList.EditCell()
                 Exit Sub
@@ -136,10 +141,13 @@ Friend Class frmCheqDef
             If DtoN(fgList.Item(i, clEndingAccount)) < 0 And fgList.Item(i, clEndingAccount) <> "    /  /  " And Trim(fgList.Item(i, clEndingAccount)) <> "" Then
                 Dim Msg1 As String = "تاریخ بستن حساب صحیح وارد گردد"
                 Msg(Msg1, vbOKOnly)
+                fgList.Row = i
                 fgList.Col = clEndingAccount
                 fgList.EditCell()
                 Exit Sub
             End If
+        Next i
+        For i = 1 To fgList.Rows - 1
             isok = True
             ' NOEDIT rows are skipped. A DELETE row without a CheqID was never stored, so nothing
             ' is sent for it.
@@ -174,9 +182,9 @@ Friend Class frmCheqDef
                     mytrn.Commit()
                 End If
             ElseIf (fgList.TextMatrix(i, clFlag) = "EDIT" Or fgList.TextMatrix(i, clFlag) = "ADD") And fgList.TextMatrix(i, clCheqID) = "" Then
-                ' An empty price becomes 0. Otherwise the value is converted to a whole number,
+                ' An empty price becomes 0. Otherwise the value is converted to a decimal number,
                 ' while UPDATE sends it through SqlNumber.
-                Dim Price As Integer
+                Dim Price As Decimal
                 If fgList.Item(i, clPrice) Is Nothing Then
                     Price = 0
                 Else
@@ -193,7 +201,7 @@ Friend Class frmCheqDef
                                 IIf(DtoN(fgList.Item(i, clEndingAccount)) < 0 Or fgList.Item(i, clEndingAccount) = "    /  /  ", "", "," & DtoN(fgList.Item(i, clEndingAccount))) & _
                                " ," & SqlNumber(fgList.Item(i, clPCount)) & _
                                " ,null," & _
-                               Price & _
+                               Price.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                                ",'" & Replace(fgList.Item(i, clRepPath) & "", "'", "''") & "')"
                 mytrn = MyCn.BeginTransaction
                 If SQLLib.ExecuteX(mySql_, , , , True, , mytrn) < 0 Then
@@ -289,13 +297,14 @@ Herr:
 
     Private Sub fgList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fgList.KeyDown
         If e.KeyCode = System.Windows.Forms.Keys.Insert Then
-            ' Unlike the New button, this sets no flag and no DevID. The row is picked up by
+            ' Unlike the New button, this sets no flag. The row is picked up by
             ' Save_Form only after an edit marks it EDIT.
             fgList.Rows = fgList.Rows + 1
             fgList.TopRow = fgList.Rows - 1
             fgList.Row = fgList.Rows - 1
             fgList.Item(fgList.Row, clCheqStatus) = True
             fgList.Item(fgList.Row, clBeginingAccount) = curDate
+            fgList.Item(fgList.Row, clDevID) = 5
 
         End If
 
@@ -523,10 +532,11 @@ Error_Renamed:
                 .TextMatrix(Row_, clDetailName2) = ""
                 .TextMatrix(Row_, clDetailCode2) = ""
             Else
-                ' The combo value has the form "code●name". Text without "●" fails on Cutting(1);
-                ' the error is swallowed, so the name keeps the typed text and the code is left
-                ' unchanged.
+                ' The combo value has the form "code●name". Text without "●" clears the code, then
+                ' fails on Cutting(1); the error is swallowed, so the name keeps the typed text and
+                ' save asks for the bank again.
                 Dim Cutting() As String = Split(BatchString_, "●")
+                If UBound(Cutting) < 1 Then .TextMatrix(Row_, clDetailCode2) = ""
                 If Cutting(1) IsNot Nothing Then .TextMatrix(Row_, clDetailName2) = (Cutting(1))
                 If Cutting(0) IsNot Nothing Then .TextMatrix(Row_, clDetailCode2) = Trim(Cutting(0))
             End If
@@ -577,14 +587,14 @@ herr:
         If e.KeyCode = Keys.Enter Then
             Dim DT As DataTable
             ' The next cheque is the highest issued number in an active series plus one. It is
-            ' accepted only while it stays inside CheqNo through CheqNo + PCount; for example, a
+            ' accepted only while it stays inside CheqNo through CheqNo + PCount - 1; for example, a
             ' series from 100 with PCount 25 and 110 issued gives 111.
             DT = SQLLib.SelectX("SELECT max(R.CheqNo) + 1 as MCheqNo,R.DetailCode2,DetailAccDesc AS DetailDesc2 FROM dbo.RecPay R" & _
                     " INNER JOIN dbo.ChequeSerials CQ ON R.DetailCode2 = CQ.DetailCode2" & _
                     " INNER JOIN dbo.A_DetailAccIdent D ON R.DetailCode2 = D.DetailAccCode " & _
-                    "WHERE CheqID=" & fgList.TextMatrix(fgList.Row, clCheqID) & " AND   CQ.CheqStatus =1 And R.CheqNo BETWEEN " & SqlNumber(fgList.Item(fgList.Row, clCheqNo)) & " AND " & SqlNumber(fgList.Item(fgList.Row, clCheqNo)) & " + " & SqlNumber(fgList.Item(fgList.Row, clPCount)) & _
+                    "WHERE CheqID=" & fgList.TextMatrix(fgList.Row, clCheqID) & " AND   CQ.CheqStatus =1 And R.CheqNo BETWEEN " & SqlNumber(fgList.Item(fgList.Row, clCheqNo)) & " AND " & SqlNumber(fgList.Item(fgList.Row, clCheqNo)) & " + " & SqlNumber(fgList.Item(fgList.Row, clPCount)) & " - 1" & _
                     " GROUP BY R.DetailCode2,D.DetailAccDesc,PCount,CQ.CheqNo" & _
-                    " HAVING (max(R.CheqNo) + 1 BETWEEN CQ.CheqNo and   CQ.CheqNo + PCount)")
+                    " HAVING (max(R.CheqNo) + 1 BETWEEN CQ.CheqNo and   CQ.CheqNo + PCount - 1)")
             If DT.Rows.Count > 0 Then
                 fgList.ShowErrors = False
                 ' The value has the form "number●code●name", which PostChanges copies into the
@@ -613,7 +623,7 @@ herr:
         Dim n As Short
         Dim SF As New SaveFileDialog
         Dim FF As String = ""
-        ' This replaces the handler set above, so errors during the export are skipped.
+        ' This replaces the handler set above; an error while saving the file is passed to it.
         On Error Resume Next
         SF.Filter = "Excel files (*.xlsx)|*.xlsx"
         SF.Title = "ذخیره فایل اکسل"
@@ -627,6 +637,7 @@ herr:
             ' Only visible rows are written, so rows hidden by the detail grid's filter are left
             ' out.
             fglistDetail.SaveExcel(FF, C1.Win.C1FlexGrid.FileFlags.VisibleOnly Or C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+            If Err.Number <> 0 Then GoTo Herr
         End If
         SF.Dispose()
         Exit Sub
