@@ -90,7 +90,7 @@ Friend Class frmCheqDefMain
             If fgList.TextMatrix(i, clFlag) = "DELETE" And fgList.TextMatrix(i, clCheqID) <> "" Or (fgList.TextMatrix(i, clFlag) = "EDIT" And fgList.TextMatrix(i, clCheqID) <> "") Then
 
                 Query = "SELECT R.CheqNo," & "( ' شماره ' + STR(R.ReceiveNo) + ' در سال ' + FinancYear + ' سررسیدچک ' + StrCheqDate" & ") AS RecieveS  " & _
-                " FROM dbo.ChequeSerials CS INNER JOIN dbo.RecPay R ON  CS.DetailCode2 = R.DetailCode2 AND CS.DevID = R.DevID WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, 5)) & " AND " & SqlNumber(fgList.Item(i, 5)) & " + " & SqlNumber(fgList.Item(i, 3)) & ")   AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, 10))
+                " FROM dbo.ChequeSerials CS INNER JOIN dbo.RecPay R ON  CS.DetailCode2 = R.DetailCode2 AND CS.DevID = R.DevID WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, 5)) & " AND " & SqlNumber(fgList.Item(i, 5)) & " + " & SqlNumber(fgList.Item(i, 3)) & " - 1)   AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, 10))
                 Transaction = Nothing
                 Status1 = SQLLib.SelectX(Query, Transaction, "CS.CheqNo")
                 If (Status1.Rows().Count() > 0) Then
@@ -99,31 +99,32 @@ Friend Class frmCheqDefMain
                     Dim frmOrder As New frmOrderTest
                     frmOrder.Outcal(4, "", "", "چک های ثبت شده دسته چک", reason, _
                     "SELECT R.CheqNo as pcode," & "( ' شماره ' + STR(R.ReceiveNo) + ' در سال ' + FinancYear + ' سررسیدچک ' + StrCheqDate" & ") AS PName  " & _
-          " FROM dbo.ChequeSerials CS INNER JOIN dbo.RecPay R ON  CS.DetailCode2 = R.DetailCode2 AND CS.DevID = R.DevID WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, 5)) & " AND " & SqlNumber(fgList.Item(i, 5)) & " + " & SqlNumber(fgList.Item(i, 3)) & ")  AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, 10)))
+          " FROM dbo.ChequeSerials CS INNER JOIN dbo.RecPay R ON  CS.DetailCode2 = R.DetailCode2 AND CS.DevID = R.DevID WHERE  (R.CheqNo BETWEEN " & SqlNumber(fgList.Item(i, 5)) & " AND " & SqlNumber(fgList.Item(i, 5)) & " + " & SqlNumber(fgList.Item(i, 3)) & " - 1)  AND CS.DetailCode2 =" & SqlNumber(fgList.Item(i, 10)))
                     Call Recovery_Form()
                     Exit Sub
                 End If
             End If
 
         Next
-        ' Validation and writing share this loop, and each row commits in its own transaction.
-        ' When a later row fails a check, the rows above it are already stored while the grid
-        ' still shows their old flags. Every row is checked, including unchanged ones and hidden
-        ' deleted ones.
+        ' Every row is checked first, including unchanged ones, but not new rows deleted before
+        ' saving; each row then commits in its own transaction in the second loop.
         For i = 1 To fgList.Rows - 1
+            If fgList.TextMatrix(i, clFlag) = "DELETE" And fgList.TextMatrix(i, clCheqID) = "" Then Continue For
             If Not IsInt(fgList.Item(i, 10)) Then
                 strMessage = "بانک صحیح واردگردد"
                 Call Msg(strMessage, MsgBoxStyle.OkOnly)
+                fgList.Row = i
                 fgList.Col = 2
                 fgList.EditCell()
                 Exit Sub
             End If
             ' The count and the first number must be non-zero whole numbers. The balance may be
             ' zero.
-            If Not IsInt(fgList.Item(i, 3)) Or fgList.Item(i, 3) = 0 Then
+            If Not IsInt(fgList.Item(i, 3)) OrElse fgList.Item(i, 3) = 0 Then
                 strMessage = "تعداد چک دسته چک صحیح واردگردد"
 
                 Call Msg(strMessage, MsgBoxStyle.OkOnly)
+                fgList.Row = i
                 fgList.Col = 3
                 fgList.EditCell()
                 Exit Sub
@@ -131,13 +132,15 @@ Friend Class frmCheqDefMain
             If Not IsInt(fgList.Item(i, 4)) Then
                 strMessage = "مبلغ موجودی صحیح واردگردد"
                 Call Msg(strMessage, MsgBoxStyle.OkOnly)
+                fgList.Row = i
                 fgList.Col = 4
                 fgList.EditCell()
                 Exit Sub
             End If
-            If Not IsInt(fgList.Item(i, 5)) Or fgList.Item(i, 5) = 0 Then
+            If Not IsInt(fgList.Item(i, 5)) OrElse fgList.Item(i, 5) = 0 Then
                 strMessage = "شماره اولین چک صحیح واردگردد"
                 Call Msg(strMessage, MsgBoxStyle.OkOnly)
+                fgList.Row = i
                 fgList.Col = 5
                 fgList.EditCell()
                 Exit Sub
@@ -145,6 +148,7 @@ Friend Class frmCheqDefMain
             If DtoN(fgList.Item(i, 6)) < 0 Then
                 strMessage = " تاریخ افتتاح حساب صحیح وارد گردد"
                 Call Msg(strMessage, MsgBoxStyle.OkOnly)
+                fgList.Row = i
                 fgList.Col = 6
                 fgList.EditCell()
                 Exit Sub
@@ -154,10 +158,13 @@ Friend Class frmCheqDefMain
             If (DtoN(fgList.Item(i, 7)) < 0 And fgList.Item(i, 7) <> "    /  /  ") And (Trim(fgList.Item(i, 7)) <> "") Then
                 strMessage = "تاریخ بستن حساب صحیح وارد گردد"
                 Call Msg(strMessage, MsgBoxStyle.OkOnly)
+                fgList.Row = i
                 fgList.Col = 7
                 fgList.EditCell()
                 Exit Sub
             End If
+        Next
+        For i = 1 To fgList.Rows - 1
 
             SetBilCaption = True
 
@@ -327,14 +334,15 @@ error_Renamed:
     Private Sub fgList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fgList.KeyDown
         Dim KeyCode As Short = e.KeyCode
         Dim Shift As Short = e.KeyData \ &H10000
-        ' Unlike the New button, a row added with Insert gets no flag and no DevID. Save skips it
-        ' until an edit marks it EDIT.
+        ' Unlike the New button, a row added with Insert gets no flag. Save skips it until an edit
+        ' marks it EDIT.
         If KeyCode = System.Windows.Forms.Keys.Insert Then
             fgList.Rows = fgList.Rows + 1
             fgList.TopRow = fgList.Rows - 1
             fgList.Row = fgList.Rows - 1
             fgList.Item(fgList.Row, 1) = True
             fgList.Item(fgList.Row, 6) = curDate
+            fgList.Item(fgList.Row, 11) = 5
         End If
         If KeyCode = System.Windows.Forms.Keys.Enter Then
             KeyCode = e.KeyCode
@@ -614,9 +622,11 @@ RepErr:
                 .TextMatrix(Row_, clDetailCode2) = ""
 
             Else
-                ' Combo items are "code●name". Text without ● makes Result(1) raise, and On Error
-                ' jumps to the end, leaving the typed text in place and the code unchanged.
+                ' Combo items are "code●name". Text without ● clears the code, then makes Result(1)
+                ' raise, and On Error jumps to the end, leaving the typed text in place; save asks
+                ' for the bank again.
                 Result = Split(BatchString_, "●")
+                If UBound(Result) < 1 Then .TextMatrix(Row_, clDetailCode2) = ""
                 If Not Result(1) Is Nothing Then
                     .TextMatrix(Row_, clDetailName2) = Result(1)
                 End If
@@ -668,6 +678,7 @@ NxRow:
             SaveFileName = Dig.FileName
             ' Exports only the detail grid, with its header rows, as an .xlsx file.
             fglistDetail.SaveExcel(SaveFileName, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells Or C1.Win.C1FlexGrid.FileFlags.OpenXml)
+            If Err.Number <> 0 Then GoTo error_Renamed
         End If
         Dig.Dispose()
         Exit Sub
