@@ -229,14 +229,14 @@ Partial Friend Class frmDocumentRecodring
                 ' skipped. Val turns any other non-numeric text into 0.
                 If Trim(TempDocNo.Text) <> "جديد" And Trim(TempDocNo.Text) <> "" Then
 
-                    RSDetailAccCode3 = New DataView(UseX("A_AccDocItems Where   TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode3 > 0", ""))
+                    RSDetailAccCode3 = New DataView(UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode3 > 0", ""))
                     ' Column 5 is shown only when some item uses DetailAccCode3. Column 4 is shown
                     ' when any detail code is in use.
                     If RSDetailAccCode3.Count > 0 Then
                         fgList.ColumnCollection(4).Visible = True
                         fgList.ColumnCollection(5).Visible = True
                     Else
-                        RSDetailAccCode = New DataView(UseX("A_AccDocItems Where   TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode > 0", ""))
+                        RSDetailAccCode = New DataView(UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode > 0", ""))
                         If Not (RSDetailAccCode.Count = 0) Then
                             fgList.ColumnCollection(4).Visible = True
                             fgList.ColumnCollection(5).Visible = False
