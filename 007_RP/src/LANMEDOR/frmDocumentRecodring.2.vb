@@ -71,13 +71,13 @@ Partial Friend Class frmDocumentRecodring
 
         FinancYear.Text = pFinancYear
         If Trim(TempDocNo.Text) <> "جديد" And Trim(TempDocNo.Text) <> "" Then
-            RSDetailAccCode3 = New DataView(JMPUB.SQLLib.UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " and DetailAccCode3 > 0", "", Nothing, "", 0, 200, False, 3600))
+            RSDetailAccCode3 = New DataView(JMPUB.SQLLib.UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & TempDocNo.Text & " and DetailAccCode3 > 0", "", Nothing, "", 0, 200, False, 3600))
             If RSDetailAccCode3.Count <> 0 Then
                 fgList.ColHidden(3) = False
                 fgList.ColHidden(4) = False
                 fgList.ColHidden(5) = False
             Else
-                RSDetailAccCode = New DataView(JMPUB.SQLLib.UseX("A_AccDocItems Where   TempDocNo = " & TempDocNo.Text & " and DetailAccCode > 0", "", Nothing, "", 0, 200, False, 3600))
+                RSDetailAccCode = New DataView(JMPUB.SQLLib.UseX("A_AccDocItems Where FinancYear = '" & FinancYear.Text.Replace("'", "''") & "' And  TempDocNo = " & TempDocNo.Text & " and DetailAccCode > 0", "", Nothing, "", 0, 200, False, 3600))
                 If RSDetailAccCode.Count <> 0 Then
                     fgList.ColHidden(4) = False
                     fgList.ColHidden(5) = True

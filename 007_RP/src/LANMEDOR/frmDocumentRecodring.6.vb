@@ -46,13 +46,13 @@ Partial Class frmDocumentRecodring
             ' This checks the deepest detail level first, because any item with DetailAccCode3
             ' needs columns 3 to 5. Only when there is none does the DetailAccCode check decide
             ' columns 4 and 5.
-            RSDetailAccCode3 = New DataView(SQLLib.UseX("A_AccDocItems Where   TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode3 > 0"))
+            RSDetailAccCode3 = New DataView(SQLLib.UseX("A_AccDocItems Where FinancYear = '" & Trim(pFinancYear).Replace("'", "''") & "' And  TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode3 > 0"))
             If RSDetailAccCode3.Count <> 0 Then
                 fgList.ColumnCollection(3).Visible = True
                 fgList.ColumnCollection(4).Visible = True
                 fgList.ColumnCollection(5).Visible = True
             Else
-                RSDetailAccCode = New DataView(SQLLib.UseX("A_AccDocItems Where   TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode > 0"))
+                RSDetailAccCode = New DataView(SQLLib.UseX("A_AccDocItems Where FinancYear = '" & Trim(pFinancYear).Replace("'", "''") & "' And  TempDocNo = " & Val(TempDocNo.Text) & " and DetailAccCode > 0"))
                 If RSDetailAccCode.Count <> 0 Then
                     fgList.ColumnCollection(4).Visible = True
                     fgList.ColumnCollection(5).Visible = False
