@@ -235,18 +235,22 @@ Public Class RPJobsTests
             Dim N = F.fgList.Rows
             F.cmdMod.PerformClick()
             F._Command1_3.PerformClick()
-            Assert.Equal(N + 1, F.fgList.Rows)
-            Typed(F.fgList, N, 2, "9411●بانك ملت شعبه مركزي")
-            Typed(F.fgList, N, 3, "0")
-            Typed(F.fgList, N, 4, "0")
-            Typed(F.fgList, N, 5, "7700100")
+            F._Command1_3.PerformClick()
+            Assert.Equal(N + 2, F.fgList.Rows)
+            ' A whole book first, then one with a count of 0: the refusal writes neither, so the first is saved once.
+            For Each C In {Tuple.Create(N, "25", "7700200"), Tuple.Create(N + 1, "0", "7700100")}
+                Typed(F.fgList, C.Item1, 2, "9411●بانك ملت شعبه مركزي")
+                Typed(F.fgList, C.Item1, 3, C.Item2)
+                Typed(F.fgList, C.Item1, 4, "0")
+                Typed(F.fgList, C.Item1, 5, C.Item3)
+            Next
             Assert.Equal({"تعداد چک دسته چک صحیح واردگردد"}, Shown(Sub() F._Command1_1.PerformClick()))
-            Typed(F.fgList, N, 3, "50")
+            Typed(F.fgList, N + 1, 3, "50")
             Assert.Empty(Shown(Sub() F._Command1_1.PerformClick()))
-            Assert.Equal("بانك ملت شعبه مركزي 50 7700100", String.Join(" ", Enumerable.Range(1, F.fgList.Rows - 1).Where(Function(R) F.fgList.TextMatrix(R, 10) = "9411").
+            Assert.Equal("بانك ملت شعبه مركزي 25 7700200 بانك ملت شعبه مركزي 50 7700100", String.Join(" ", Enumerable.Range(1, F.fgList.Rows - 1).Where(Function(R) F.fgList.TextMatrix(R, 10) = "9411").
                                                                               Select(Function(R) F.fgList.TextMatrix(R, 2) & " " & F.fgList.TextMatrix(R, 3) & " " & F.fgList.TextMatrix(R, 5))))
         End Sub)
-        Assert.Equal("7700100 50 True", String.Join(" ", SQLLib.SelectX("Select CheqNo, PCount, CheqStatus From ChequeSerials Where DetailCode2 = 9411").Rows(0).ItemArray))
+        Assert.Equal("7700100 50 True 7700200 25 True", String.Join(" ", SQLLib.SelectX("Select CheqNo, PCount, CheqStatus From ChequeSerials Where DetailCode2 = 9411 Order By CheqNo").Rows.Cast(Of DataRow).SelectMany(Function(R) R.ItemArray)))
     End Sub
 
     <Fact>
