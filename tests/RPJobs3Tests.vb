@@ -118,7 +118,7 @@ Public Class RPJobs3Tests
     End Sub
 
     ' A source of receipts as a user enters it: its code, its description (typed: the box is open), its account from the help search; then,
-    ' with the source saved, a changed description makes it savable again (the typing enables the save button) and is saved.
+    ' with the source saved, a changed description makes it savable again (the typing enables the save button) and is saved; then deleted.
     <Fact>
     Public Sub SourceIsTypedWithItsAccountFromTheSearchAndItsDescriptionChanged()
         Ui.Run(AddressOf TestDb.LoggedIn)
@@ -137,8 +137,10 @@ Public Class RPJobs3Tests
             Members.Invoke(F.RPDsc, "OnKeyPress", New KeyPressEventArgs("ي"c))
             F.RPDsc.Text = "فروش نقدي شعبه يك"
             Assert.Empty(Dialogs.Answering(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("1 فروش نقدي شعبه يك 61101", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9811").Rows(0).ItemArray))
+            InvSaleJobsTests.Confirming(Sub() F.cmdDel.PerformClick())
         End Sub)
-        Assert.Equal("1 فروش نقدي شعبه يك 61101", String.Join(" ", SQLLib.SelectX("Select RPCode, RPDsc, AstCode From RecPayType Where RPID = 9811").Rows(0).ItemArray))
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From RecPayType Where RPID = 9811")))
     End Sub
 
     Private Shared Function Lines0(ByVal T As DataTable, ParamArray Cols() As String) As String
