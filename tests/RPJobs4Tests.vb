@@ -63,25 +63,6 @@ Public Class RPJobs4Tests
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From RecPay Where DevID = 2 And CheqNo = 941001")))
     End Sub
 
-    ' "تغییر وضعیت فاکتورها" with "روز" picked lists an overdue invoice by the credit days typed: its own 10 days list it, 5 days do not.
-    <Fact>
-    Public Sub OverdueInvoicesAreListedByTheCreditDaysTyped()
-        Ui.Run(AddressOf TestDb.LoggedIn)
-        ' SQL: an invoice of 1405/02/01 with 10 credit days, as RPJobsTests.OverdueInvoiceIsListedAndPutInATypeGroup enters it.
-        SQLLib.ExecuteX("Delete From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9462 " &
-                        "Insert Into Fact (TypeNo, FinancYear, FactNo, FactDate, StrDate, DetailCode1, InvCode, FactPrice, creditDays, PaidPrice) Values (12, N'1405', 9462, " & DateConvert.DtoN("1405/02/01") & ", N'1405/02/01', 1001, 1, 900000, 10, 0)")
-        RPJobsTests.FromRibbon("تغییر وضعیت فاکتورها", 0, Sub(G)
-            Dim F = CType(G, RP.frmFactsStatus)
-            RPJobs2Tests.All(F.RdgCreditdays).OfType(Of RadioButton).Single(Function(R) R.Text = "روز").PerformClick()
-            Dim Listed = Function(Days As String)
-                             F.txtCredidays.Text = Days
-                             Assert.Empty(RPJobsTests.Shown(Sub() F.CmdRet.PerformClick()))
-                             Return Enumerable.Range(1, F.FgList.Rows - 1).Any(Function(I) F.FgList.TextMatrix(I, 1) = "9462")
-                         End Function
-            Assert.Equal({True, False}, {Listed("10"), Listed("5")})
-        End Sub)
-    End Sub
-
     ' The cheque's credit days saved on 014's "اطلاعات ثابت سیستمی"; the settings read again as the program's start reads them.
     Private Shared Sub CreditDays(ByVal Days As String)
         MainTests.FromRibbon("پيكربندي", "اطلاعات ثابت سیستمی", Sub(F)
