@@ -24,6 +24,15 @@ Public Class RPJobs6Tests
     <Fact>
     Public Sub CashReceiptOnASourceOfSaleInvoicesShowsTheInvoiceTypeOverItsNumber()
         Source()
+        ' Recalled by its code in add mode and saved again: it keeps its invoice type.
+        RPJobsTests.FromRibbon("معرفي منابع", 0, Sub(G)
+            Dim S = CType(G, RP.frmSUse)
+            If S.cmdIns.Text = "اضافه" Then S.cmdIns.PerformClick()
+            S.RPID.Text = "9601"
+            Assert.Empty(RPJobsTests.Shown(Sub() Members.Invoke(S, "RPID_KeyDown", S.RPID, New KeyEventArgs(Keys.Return))))
+            Members.Invoke(S.RPDsc, "OnKeyPress", New KeyPressEventArgs("ي"c))
+            Assert.Empty(RPJobsTests.Shown(Sub() S.cmdSave.PerformClick()))
+        End Sub)
         Assert.Equal("5 12 1", String.Join(" ", SQLLib.SelectX("Select BaseType, BaseTypeNo, BaseDetailNo From RecPayType Where RPID = 9601").Rows(0).ItemArray))
         RPJobsTests.FromRibbon("دريافت نقدي", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
