@@ -165,7 +165,7 @@ Partial Friend Class frmCircularPriceTemp
         FlexDetail.FinishEditing()
         MyTrans = MyCn.BeginTransaction()
         If PId = "جدید" Then
-            LastPriceTypH = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeHT ", MyTrans)
+            LastPriceTypH = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeHT WITH (UPDLOCK, HOLDLOCK) ", MyTrans)
             If IsDBNull(LastPriceTypH.Rows.Item(0).Item("PId")) Then
                 PId = "1"
             Else
@@ -195,17 +195,17 @@ Partial Friend Class frmCircularPriceTemp
             End If
             If fgList.TextMatrix(i, ClFlag) = "DELETE" And fgList.TextMatrix(i, ClPId) <> "" Then
                 qry = "DELETE From GoodPriceTypeT Where PId=" & SqlNumber(fgList.TextMatrix(i, ClPId)) & "And GoodCode ='" & Replace(fgList.TextMatrix(i, ClGoodCode), "'", "''") & "'"
-                SQLLib.ExecuteX(qry, , , False, , , MyTrans)
+                If SQLLib.ExecuteX(qry, , , False, , , MyTrans) < 0 Then GoTo MyRollbackHandler
 
             ElseIf fgList.TextMatrix(i, ClFlag) = "EDIT" And fgList.TextMatrix(i, ClPId) <> "" Then
                 qry = "UPDATE GoodPriceTypeT SET " & " Pfprice=" & SqlNumber(fgList.TextMatrix(i, ClPfprice)) & " ,Psprice=" & SqlNumber(fgList.TextMatrix(i, ClPsprice)) & " ,Puprice=" & SqlNumber(fgList.TextMatrix(i, ClPuprice)) & " WHERE PId=" & SqlNumber(fgList.TextMatrix(i, ClPId)) & "And GoodCode ='" & Replace(fgList.TextMatrix(i, ClGoodCode), "'", "''") & "'"
-                SQLLib.ExecuteX(qry, , , False, , , MyTrans)
+                If SQLLib.ExecuteX(qry, , , False, , , MyTrans) < 0 Then GoTo MyRollbackHandler
 
             ElseIf fgList.TextMatrix(i, ClFlag) = "EDIT" Or fgList.TextMatrix(i, ClFlag) = "ADD" Then
                 qry = "INSERT GoodPriceTypeT( GoodCode,Pfprice,Psprice,Puprice,PId) Values('" & Replace(fgList.TextMatrix(i, ClGoodCode), "'", "''") & "', " _
                                                     & SqlNumber(fgList.TextMatrix(i, ClPfprice)) & " ," & SqlNumber(fgList.TextMatrix(i, ClPsprice)) & " ," _
                                                     & SqlNumber(fgList.TextMatrix(i, ClPuprice)) & " ," & PId & ")"
-                SQLLib.ExecuteX(qry, , , , , , MyTrans)
+                If SQLLib.ExecuteX(qry, , , , , , MyTrans) < 0 Then GoTo MyRollbackHandler
             End If
 ContinueFor:
         Next i
@@ -496,7 +496,7 @@ MyRollbackHandler:
         TxtUserS.Text = ""
         Dim i As Integer
         For i = 1 To FlexDetail.Rows - 1
-            FlexDetail.TextMatrix(i, ClFlag) = "ADD"
+            If FlexDetail.TextMatrix(i, ClFlag) <> "DELETE" Then FlexDetail.TextMatrix(i, ClFlag) = "ADD"
             FlexDetail.TextMatrix(i, ClPId) = ""
         Next
 
@@ -520,6 +520,10 @@ MyRollbackHandler:
         Dim Col As Short
         Dim FoundCol As Boolean
         Col = CShort(tCol + 1)
+        If Col = Vsf.Cols Then
+            Col = 1
+            If Not tRow = Vsf.Rows - 1 Then Vsf.Row = tRow + 1
+        End If
 
         FoundCol = False
         While Not FoundCol
@@ -631,7 +635,7 @@ MyRollbackHandler:
         FlexDetail.FinishEditing()
         MyTrans = MyCn.BeginTransaction()
 
-        LastPriceTypH = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeH ", MyTrans)
+        LastPriceTypH = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeH WITH (UPDLOCK, HOLDLOCK) ", MyTrans)
         If IsDBNull(LastPriceTypH.Rows.Item(0).Item("PId")) Then
             PId = "1"
         Else
@@ -639,7 +643,7 @@ MyRollbackHandler:
         End If
         InsertCmd = " INSERT INTO  GoodPriceTypeH (PId,InDate,FromDate,ToDate,Pref) VALUES ("
 
-        InsertCmd = InsertCmd & PId & "," & curDateN & "," & DateConvert.DtoN(mskFromdate.Text) & "," & DateConvert.DtoN(mskTodate.Text) & "," & txtPref.Text & ")"
+        InsertCmd = InsertCmd & PId & "," & curDateN & "," & DateConvert.DtoN(mskFromdate.Text) & "," & DateConvert.DtoN(mskTodate.Text) & "," & SqlNumber(txtPref.Text) & ")"
         CountInsert = SQLLib.ExecuteX(InsertCmd, , , , True, , MyTrans)
         If CountInsert < 0 Then GoTo MyRollbackHandler
 
