@@ -9,8 +9,8 @@ Public Class MaliTests
                    ' SQL: the sale puts a detail on 11301 and only a cost centre on 61101 in one voucher: 012's voucher screen has no cost-centre column,
                    ' and 007's takes a detail only on an account that asks for a cost centre too (its BeforeEdit), which it then requires.
                    SQLLib.ExecuteX("Delete From A_AccDocItems Where TempDocNo In (9901, 9902) Delete From A_AccDocuments Where TempDocNo In (9901, 9902) " &
-                       "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9901, N'فروش نسيه', 20415, N'1405/11/20') " &
-                       "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate) Values (N'1405', 9902, N'وصول از مشتري', 20416, N'1405/11/21') " &
+                       "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9901, N'فروش نسيه', 20415, N'1405/11/20', 20, 1) " &
+                       "Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, SystemCode, UserCode) Values (N'1405', 9902, N'وصول از مشتري', 20416, N'1405/11/21', 20, 1) " &
                        "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9901, 11301, 1001, N'فروش', 12000000, 0) " &
                        "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, DetailAccCode2, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9901, 61101, 1001, N'فروش', 0, 12000000) " &
                        "Insert Into A_AccDocItems (FinancYear, TempDocNo, AstAccCode, ArticleDesc, DebtPrice, CredPrice) Values (N'1405', 9902, 11101, N'وصول', 5000000, 0) " &
