@@ -14,7 +14,7 @@ Public Class BuyJobsTests
     End Sub
 
     ' A price circular made on the active circulars' screen with two goods of the checked supplier and their three prices; an empty end date refused.
-    ' Loaded again by its number it lists the goods; a price changed and saved again is updated in place.
+    ' Loaded again by its number it lists the goods; a price changed and saved again is updated in place, a good deleted with the Delete key is deleted.
     <Fact>
     Public Sub PriceCircularIsSavedLoadedByItsNumberAndChanged()
         AssetJobsTests.Screen("خريد", "نمایش بخشنامه های قیمت فعال", Sub(F)
@@ -42,6 +42,10 @@ Public Class BuyJobsTests
             BuyConfigJobsTests.Typed(C.FlexDetail, 2, 4, "2500")
             Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
             Assert.Equal("9801 1003 1004 1005 | 9802 2003 2500 2005", BuyConfigJobsTests.Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceType Where PId = " & PId & " Order By GoodCode"))
+            C.FlexDetail.Row = 1 : C.FlexDetail.Col = 3
+            Members.Invoke(C.FlexDetail, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() C.ToolStripSave.PerformClick()))
+            Assert.Equal("9802 2003 2500 2005", BuyConfigJobsTests.Rows("Select GoodCode, Pfprice, Psprice, Puprice From GoodPriceType Where PId = " & PId & " Order By GoodCode"))
             Assert.Equal(PId, CStr(TestDb.Scalar("Select Max(PId) From GoodPriceTypeH")))
         End Sub)
     End Sub
