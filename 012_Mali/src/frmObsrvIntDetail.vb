@@ -122,17 +122,17 @@ Friend Class frmObsrvIntDetail
         SDate = DateConvert.DtoN(SDocDate.Text)
         EDate = DateConvert.DtoN(EDocDate.Text)
         If SDate < 0 Then
-            JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", vbCritical)
             SDocDate.Focus()
             Exit Sub
         End If
         If EDate < 0 Then
-            JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", vbCritical)
             EDocDate.Focus()
             Exit Sub
         End If
         If SDate > EDate Then
-            JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", vbAbortRetryIgnore + vbYesNo)
+            JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", vbCritical)
             EDocDate.Focus()
             Exit Sub
         End If
