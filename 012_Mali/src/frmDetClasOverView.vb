@@ -206,16 +206,16 @@ Partial Friend Class frmDetClasOverView
                 SDocDate1 = JMPUB.DateConvert.DtoN(SDocDate.Text)
                 ' A negative result from DtoN is treated as an invalid date.
                 If SDocDate1 < 0 Then
-                    JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                    JMPUB.Message.Msg("تاريخ ابتداصحيح نيست", MsgBoxStyle.Critical)
                     SDocDate.Focus()
                 Else
                     EDocDate1 = JMPUB.DateConvert.DtoN(EDocDate.Text)
                     If EDocDate1 < 0 Then
-                        JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                        JMPUB.Message.Msg("تاريخ انتهاصحيح نيست", MsgBoxStyle.Critical)
                         EDocDate.Focus()
                     Else
                         If SDocDate1 > EDocDate1 Then
-                            JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.YesNo)
+                            JMPUB.Message.Msg("تاريخ انتهانبايدازتاريخ ابتداكوچكترباشد", MsgBoxStyle.Critical)
                             EDocDate.Focus()
                         Else
                             ' ssdoctype(0) is checked by default and maps to -1; the other choice
