@@ -57,7 +57,8 @@ Friend Class frmObsrvIntDetail
         DetailCode.Text = pDetailCode
 
         DocType = pDocType
-        DetailCode_Valid()
+        UserAcR = UserAccess.AccessRight(CShort(Pub1.MyUserCode), 20, 6)
+        If UserAcR.IsRead = True Then DetailCode_Valid()
         Me.ShowDialog()
     End Sub
     ''' <summary>
