@@ -14,7 +14,8 @@ Friend Class frmAstTarazView
         EDocDate.Text = pEDocDate
         txtDetailAccCode.Text = CStr(pDetailAccCode)
         txtdetailAccDesc.Text = pDetailAccDesc
-        TotalAccCode_valid()
+        UserAcR = JMPUB.UserAccess.AccessRight(CShort(JMPUB.Pub1.MyUserCode), 20, 6)
+        If UserAcR.IsRead = True Then TotalAccCode_valid()
         ShowDialog()
     End Sub
 
