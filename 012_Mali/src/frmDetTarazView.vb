@@ -12,7 +12,8 @@ Friend Class frmDetTarazView
         EDocDate.Text = pEDocDate
         txtclassCode.Text = pClassCode
         txtclassdesc.Text = pClassDesc
-        Call AstAccCode_Valid()
+        Me.UserAcR = JMPUB.UserAccess.AccessRight(CShort(Pub1.MyUserCode), 20)
+        If UserAcR.IsRead = True Then Call AstAccCode_Valid()
         ShowDialog()
     End Sub
     Private Sub AstAccCode_KeyDown(ByRef KeyCode As Short, ByRef Shift As Short)
