@@ -68,7 +68,7 @@ Public Class MaliJobs4Tests
         End Try
     End Sub
 
-    ' The article search of a subsidiary's detail balance (frmDetOverView, its search button) shows the found line under its captions.
+    ' The article search of a subsidiary's detail balance (frmDetOverView, its search button) shows the found line under its captions; a second account with no movements empties its grid and totals.
     <Fact>
     Public Sub ArticleSearchShowsTheFoundLineInItsColumns()
         Voucher(True)
@@ -88,6 +88,12 @@ Public Class MaliJobs4Tests
                                    Found = Seen(S.AnalyseGrid)
                                    S.Close()
                                End Sub))
+                           ' 11301's balance, then 11101, which has no movements in the range: the grid and totals are emptied.
+                           Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(D.AstAccCode, "OnKeyDown", New KeyEventArgs(Keys.Return))))
+                           Assert.True(D.dgBallance.Rows > D.dgBallance.FixedRows)
+                           D.AstAccCode.Text = "11101"
+                           Assert.Equal({"گردش براي اين حساب موجود نيست"}, Dialogs.Answering(Sub() Members.Invoke(D.AstAccCode, "OnKeyDown", New KeyEventArgs(Keys.Return))))
+                           Assert.Equal({D.dgBallance.FixedRows.ToString, "0"}, {D.dgBallance.Rows.ToString, D.SumRemain.Text})
                        Finally
                            M.Close()
                        End Try
