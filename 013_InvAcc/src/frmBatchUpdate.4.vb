@@ -191,7 +191,7 @@ ReportFailed:
                             Dim GoodCop As Short
                             ' Type 1 means the row's column 0 is the receipt label. Every other
                             ' row is type 2.
-                            GoodCop = IIf(Trim(.TextMatrix(.Row, 0) = "رسيد"), 1, 2)
+                            GoodCop = IIf(Trim(.TextMatrix(.Row, 0)) = "رسيد", 1, 2)
                             ChangeAmount(rw0, rw1, GLayer, GoodCop)
                         End If
                         GLayer = flxGoodList.Row
@@ -223,7 +223,7 @@ ReportFailed:
                             rw1 = RowBatch(NEWBaddid, newBadd, GoodYear)
                             GLayer = Trim(.TextMatrix(.Row, 11))
                             Dim GoodCop As Short
-                            GoodCop = IIf(Trim(.TextMatrix(.Row, 0) = "رسيد"), 1, 2)
+                            GoodCop = IIf(Trim(.TextMatrix(.Row, 0)) = "رسيد", 1, 2)
                             ChangeAmount(rw0, rw1, GLayer, GoodCop)
                         End If
                         GLayer = flxGoodList.Row
