@@ -48,7 +48,7 @@ Partial Friend Class frmRDCHAP
     Private Sub flxReports_AfterEdit(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.RowColEventArgs) Handles flxReports.AfterEdit
         Dim lngRow As Integer
         With flxReports
-            If Trim((.Item(eventArgs.Row, clRow))) = "-1" Then
+            If Trim((.Item(eventArgs.Row, clSelected))) = "-1" Then
                 With flxReports
                     For lngRow = 1 To .Rows - 1
                         If lngRow <> eventArgs.Row Then .Item(lngRow, 1) = "0"
