@@ -58,16 +58,17 @@ Public Class InvAccCosting5Tests
             InvAccCostingTests.Unissued(97511)
         End Try
     End Sub
-    ' Receipt 97521 (final purchase, 10 of 9752-1 in batch 1 of 1405, its voucher issued) is loaded by its number (the load is
-    ' disabled until it is typed): the line shows its batch as final; batch 2 typed over it is saved and the voucher issued again.
+    ' Receipt 97521 (final purchase, 10 of 9752-1 in batch 1 of 1405, 5 of 9752-2, its voucher issued) is loaded by its number (the load
+    ' is disabled until it is typed): the line shows its batch as final; batch 2 typed over the next line alone is saved and the voucher
+    ' issued again.
     <Fact>
     Public Sub BatchOfAReceiptLineIsCorrected()
         Purchase(9752, 97521)
-        For Each B In {"1", "2"}
+        For Each B In {"9752-1/1", "9752-1/2", "9752-2/2"}
             MainTests.FromRibbon("انبار", "تعريف سري ساخت", Sub(F)
                 Dim C = Function(N As String) Members.Field(F, "_" & N)
-                C("GoodCode").Text = "9752-1" : Members.Invoke(C("GoodCode"), "OnLeave", EventArgs.Empty)
-                C("BatchNo").Text = B : Members.Invoke(C("BatchNo"), "OnLeave", EventArgs.Empty)
+                C("GoodCode").Text = Split(B, "/")(0) : Members.Invoke(C("GoodCode"), "OnLeave", EventArgs.Empty)
+                C("BatchNo").Text = Split(B, "/")(1) : Members.Invoke(C("BatchNo"), "OnLeave", EventArgs.Empty)
                 Assert.Equal({"ذخیره شود؟"}, InvSaleJobsTests.Confirming(Sub() C("cmdSave").PerformClick()))
             End Sub)
         Next
@@ -87,12 +88,14 @@ Public Class InvAccCosting5Tests
                            Dim R As Integer = Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.TextMatrix(I, 7) = "9752-1")
                            Assert.Empty(InvAccCostingTests.SayingYes(Sub() G.Row = R))
                            Assert.Equal({"1", "1405", "قطعی", "10"}, {G.TextMatrix(R, 8), G.TextMatrix(R, 9), G.TextMatrix(R, 12), G.TextMatrix(R, 11)})
+                           R += 1
+                           Assert.Equal("9752-2", G.TextMatrix(R, 7))
                            Assert.Empty(InvAccCostingTests.SayingYes(Sub()
-                                                                         G.Select(R, 8) : G.StartEditing(R, 8) : G.EditText = "2" : G.FinishEditing()
+                                                                         G.Row = R : G.Select(R, 8) : G.StartEditing(R, 8) : G.EditText = "2" : G.FinishEditing()
                                                                      End Sub))
                            Assert.Contains("اصلاحات انجام شد.", InvAccCostingTests.SayingYes(Sub() F._cmdAction_1.PerformClick()))
                        End Sub)
-            Assert.Equal("2/1405", String.Join("/", SQLLib.SelectX("Select BatchNo, BatchYear From GoodRecDlv Where RDType = 1 And RDNo = 97521 And GoodCode = N'9752-1'").Rows(0).ItemArray))
+            Assert.Equal("2/1405", String.Join("/", SQLLib.SelectX("Select BatchNo, BatchYear From GoodRecDlv Where RDType = 1 And RDNo = 97521 And GoodCode = N'9752-2'").Rows(0).ItemArray))
             Assert.NotEqual(OldDoc, Doc())
             Assert.NotNull(Doc())
         Finally
