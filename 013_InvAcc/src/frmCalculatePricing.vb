@@ -556,7 +556,7 @@ L0:
             End If
 
             If TypeOf Err.GetException Is Odbc.OdbcException Then
-                ExecuteX = (-1) * CType(Err.GetException, Odbc.OdbcException).ErrorCode
+                ExecuteX = CType(Err.GetException, Odbc.OdbcException).ErrorCode
             End If
         Else
             If da1 Is Nothing Or Cm1 Is Nothing Then
