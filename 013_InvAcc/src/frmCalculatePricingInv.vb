@@ -649,7 +649,7 @@ Err_Handler:
                 cmn2.Dispose()
             End If
             If TypeOf Err.GetException Is System.Data.Odbc.OdbcException Then
-                ExecuteX = -1 * CType(Err.GetException, System.Data.Odbc.OdbcException).ErrorCode
+                ExecuteX = CType(Err.GetException, System.Data.Odbc.OdbcException).ErrorCode
             End If
         Else
             If Not (MyDa Is Nothing Or cmn Is Nothing) Then
