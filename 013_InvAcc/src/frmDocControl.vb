@@ -812,7 +812,7 @@ ErrHandler:
         rs = -2
         If UseSecondCnn Then
             If Not (adp Is Nothing Or cmdp Is Nothing) Then adp.Dispose() : cmdp.Dispose()
-            If TypeOf Err.GetException Is System.Data.Odbc.OdbcException Then rs = -1 * CType(Err.GetException, System.Data.Odbc.OdbcException).ErrorCode
+            If TypeOf Err.GetException Is System.Data.Odbc.OdbcException Then rs = CType(Err.GetException, System.Data.Odbc.OdbcException).ErrorCode
         Else
             If Not (adps Is Nothing Or cmds Is Nothing) Then adps.Dispose() : cmds.Dispose()
             If TypeOf Err.GetException Is SqlClient.SqlException Then rs = -1 * CType(Err.GetException, SqlClient.SqlException).Number
@@ -883,7 +883,7 @@ ErrHandler:
         rs = -2
         If UseSecondCnn Then
             If Not (adp Is Nothing Or cmdp Is Nothing) Then adp.Dispose() : cmdp.Dispose()
-            If TypeOf Err.GetException Is System.Data.Odbc.OdbcException Then rs = -1 * CType(Err.GetException, System.Data.Odbc.OdbcException).ErrorCode
+            If TypeOf Err.GetException Is System.Data.Odbc.OdbcException Then rs = CType(Err.GetException, System.Data.Odbc.OdbcException).ErrorCode
         Else
             If Not (adps Is Nothing Or cmds Is Nothing) Then adps.Dispose() : cmds.Dispose()
             If TypeOf Err.GetException Is SqlClient.SqlException Then rs = -1 * CType(Err.GetException, SqlClient.SqlException).Number
