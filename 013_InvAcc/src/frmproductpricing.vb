@@ -128,7 +128,7 @@ ShowErr:
 		End If
 		
 		strSQL = ""
-		strSQL = "Select max(IdCalculate) as IdCalculate From Ina_CalculateHistory"
+		strSQL = "Select max(IdCalculate) as IdCalculate From Ina_CalculateHistory Where CatCode = 31 And UserCode = " & CType(JMPUB.Pub1.MyUserCode, String) & " And SysCode = " & CType(JMPUB.Pub1.objConnect.SystemCode, String)
 		rssp = JMPUB.SQLLib.SelectX(strSQL, Trx, "", True, 0, 200, False, False, 3600)
 		If rssp.Rows.Count = 0 Then
 			JMPUB.SQLLib.PushErr("اشكال در بازخواني شاخص", 0)
