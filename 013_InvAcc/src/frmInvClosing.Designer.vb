@@ -221,7 +221,7 @@ Partial Class frmInvClosing
         Me.MinimizeBox = False
         Me.Name = "frmInvClosing"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "بستن عمليات انبار"
         Me.frmList.ResumeLayout(False)
         Me.Frame1.ResumeLayout(False)
