@@ -57,7 +57,7 @@ Partial Class frmStandardFeeRep
 		Me.ControlBox = False
 		Me.KeyPreview = True
 		Me.MaximizeBox = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.MinimizeBox = False
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.ShowInTaskbar = False
