@@ -353,7 +353,7 @@ Partial Friend Class frmStockPrice
         Me.Name = "frmStockPrice"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "گزارش موجودي ريالي كالا"
         Me.Frame2.ResumeLayout(False)
         Me.Frame2.PerformLayout()
