@@ -459,7 +459,7 @@ Partial Class frmAmountUpdate
         Me.MinimizeBox = False
         Me.Name = "frmAmountUpdate"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "اصلاح اقلام رسيد / تحويل در حسابدارى انبار ..."
         Me.Frame3.ResumeLayout(False)
         Me.Frame2.ResumeLayout(False)
