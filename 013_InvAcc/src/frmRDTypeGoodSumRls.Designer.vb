@@ -246,7 +246,7 @@ Partial Class frmRDTypeGoodSumRls
         Me.MinimizeBox = False
         Me.Name = "frmRDTypeGoodSumRls"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "گزارش گردش كالا در انبار"
         CType(Me.Report1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
