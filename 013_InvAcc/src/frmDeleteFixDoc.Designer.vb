@@ -208,7 +208,7 @@ Partial Class frmDeleteFixDoc
 		Me.MinimizeBox = False
 		Me.Name = "frmDeleteFixDoc"
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.Text = "حذف اسناد مغايرت انبار"
 		Me.Frame1.ResumeLayout(False)
 		Me.Frame2.ResumeLayout(False)
