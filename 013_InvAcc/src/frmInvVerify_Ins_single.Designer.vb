@@ -690,7 +690,7 @@
 		Me.Name = "frmInvVerify_Ins_single"
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.ShowInTaskbar = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.Text = "ورود اطلاعات انبارگرداني-تك ركورد"
 		Me.FraMain.ResumeLayout(False)
 		Me.FraMain.PerformLayout()
