@@ -237,7 +237,7 @@ Partial Class frmEvaluateGoodRdPricd
 		Me.MinimizeBox = False
 		Me.Name = "frmEvaluateGoodRdPricd"
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.Text = "ارزيابي قيمت تمام شده خريد"
 		Me.frm2.ResumeLayout(False)
 		Me.frm1.ResumeLayout(False)
