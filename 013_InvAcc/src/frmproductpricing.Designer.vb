@@ -284,7 +284,7 @@ Partial Class frmproductpricing
         Me.MinimizeBox = False
         Me.Name = "frmproductpricing"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "قيمت گذاري محصول"
         Me.Frame1.ResumeLayout(False)
         Me.Frame1.PerformLayout()
