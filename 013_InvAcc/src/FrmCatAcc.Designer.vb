@@ -190,7 +190,7 @@ Partial Class frmCatAcc
         Me.Name = "frmCatAcc"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "معرفي طبقه كالا"
         CType(Me.dgList, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.adcCatSource, System.ComponentModel.ISupportInitialize).EndInit()
