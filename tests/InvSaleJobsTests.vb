@@ -305,7 +305,7 @@ Public Class InvSaleJobsTests
 
     ' Persons ("code name position [date]") typed into the blank row of the persons' window (the persons button of
     ' 012's "سهامداران"; 006's customer screen hides its own), under its columns' captions: the code inserts the person, the rest is kept as the user moves on to the new blank row.
-    ' The window opened again lists them, and a person Deleted there leaves the others listed.
+    ' The window opened again lists them (above its new blank row, which shows the next free code), and a person Deleted there leaves the others listed.
     Friend Shared Sub CompanyPersons(ByVal Deleted As String, ByVal ParamArray Persons As String())
         MaliJobsTests.FromRibbon("سهامداران",
                              Sub(F As Object)
@@ -330,7 +330,7 @@ Public Class InvSaleJobsTests
                                  P = Application.OpenForms.Cast(Of Form).Single(Function(O) O.GetType.Name = "frmCompanyPersonels")
                                  Try
                                      Dim G As Object = Members.Field(P, "_vsfCompanyPersonels"), Codes = Persons.Select(Function(S) S.Split(" "c)(0))
-                                     Dim Listed = Function() Enumerable.Range(1, G.Rows - 1).Select(Function(I) CStr(G.get_TextMatrix(I, 1))).ToList
+                                     Dim Listed = Function() Enumerable.Range(1, G.Rows - 2).Select(Function(I) CStr(G.get_TextMatrix(I, 1))).ToList
                                      Assert.Empty(Codes.Except(Listed()))
                                      If Deleted IsNot Nothing Then
                                          G.Select(Listed().IndexOf(Deleted) + 1, 1)
