@@ -103,6 +103,7 @@ Friend Class frmDocDelete
             Me.PrgInsDelDoc.Visible = True
             Me.cmdDelete.Enabled = False
             Me.cmdExit.Enabled = False
+            Me.fglist.Enabled = False
             Me._chkForm_0.Enabled = False
             Me._chkForm_1.Enabled = False
             Me.lblDesc.ForeColor = System.Drawing.Color.Red
@@ -288,6 +289,7 @@ L1:
                 ' example -547.
                 If result < -1 Then
                     Me.BackgroundWorker1.CancelAsync()
+                    e.Cancel = True
                     tr.Rollback()
                     PushErr("خطا در حذف اسناد")
 
@@ -311,11 +313,20 @@ L1:
         Me.PrgInsDelDoc.Visible = False
         Me.cmdDelete.Enabled = True
         Me.cmdExit.Enabled = True
+        Me.fglist.Enabled = True
         Me._chkForm_0.Enabled = True
         Me._chkForm_1.Enabled = True
         fglist.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
-        Me.lblDesc.ForeColor = System.Drawing.Color.Purple
-        Me.lblDesc.Text = "حذف انجام شد"
+        If e.Error IsNot Nothing Then
+            PushErr(e.Error.Message)
+            QueryErrors()
+        End If
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            Me.lblDesc.Text = "خطا در حذف اسناد"
+        Else
+            Me.lblDesc.ForeColor = System.Drawing.Color.Purple
+            Me.lblDesc.Text = "حذف انجام شد"
+        End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
     End Sub
     ''' <summary>
@@ -419,7 +430,6 @@ ErrLbl:
         Dim i As Integer
         Dim sfd As New SaveFileDialog
         Dim fileName As String = ""
-        On Error Resume Next
         sfd.Filter = "Excel files (*.xlsx)|*.xlsx"
         sfd.Title = "ذخیره فایل اکسل"
         sfd.DefaultExt = "xlsx"
