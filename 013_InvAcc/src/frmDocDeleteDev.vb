@@ -281,7 +281,6 @@ Err_:
         Dim sfd As New System.Windows.Forms.SaveFileDialog
         Dim path As String = ""
 
-        On Error Resume Next
         sfd.Filter = "Excel files (*.xlsx)|*.xlsx"
         sfd.Title = "ذخیره فایل اکسل"
         sfd.DefaultExt = "xlsx"
