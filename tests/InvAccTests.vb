@@ -71,7 +71,7 @@ Public Class InvAccTests
         End Sub)
     End Sub
 
-    ' A search typed with Persian letters finds the name stored with Arabic ones; cancel leaves the boxes as they were.
+    ' A search typed with Persian letters finds the name stored with Arabic ones; cancel leaves the boxes as they were; a source is found.
     <Fact>
     Public Sub CodeSearchReturnsThePickedDetailAccount()
         Ui.Run(Sub()
@@ -86,6 +86,16 @@ Public Class InvAccTests
             Assert.Equal("انبار مركزي", Desc.Text)
             Dialogs.Answering(Of frmDescSearch)(Sub() Dsc_Srch.DscSrch(Pub1.enmSearchCode.accDetail, Code, Desc), Sub(F) F.cmdCancel.PerformClick())
             Assert.Equal("1001", Code.Text)
+            ' A source (search 8, its rows in their groups of sources and uses) is found by its text.
+            SQLLib.ExecuteX("If Not Exists (Select * From RecPayType Where RPID = 9481) Insert Into RecPayType (RPID, RPCode, RPDsc, grpCode) Values (9481, 1, N'فروش ضايعات', 1)")
+            Dialogs.Answering(Of frmDescSearch)(Sub() Dsc_Srch.DscSrch(CType(8, Pub1.enmSearchCode), Code, Desc),
+                                                Sub(F)
+                                                    F.Description.Text = "ضايعات"
+                                                    F.Command1.PerformClick()
+                                                    F.cmdOk.PerformClick()
+                                                    F.Close()
+                                                End Sub)
+            Assert.Equal({"9481", "فروش ضايعات"}, {Code.Text, Desc.Text})
         End Sub)
     End Sub
 
