@@ -154,8 +154,8 @@ Friend Class frmInv
     End Sub
 
     ''' <summary>
-    ''' Entry point. The form is shown before data loads. The first list holds all Inventory rows,
-    ''' while later reloads filter by varCallType.
+    ''' Entry point. The form is shown before data loads. The first list and later reloads all
+    ''' filter by varCallType.
     ''' </summary>
     Public Sub outcall(ByRef pCallType As JMPUB.Pub1.CallTypeEnum)
         Me.Show()
@@ -169,7 +169,7 @@ Friend Class frmInv
 
         varCallType = pCallType
 
-        adcInventorySource.DataSource = JMPUB.SQLLib.SelectX("Select InvCode, InvName, ADDRESS, DetailCode, InvType, virtualFlag, invClass, Stockflag, Tel, address2, SharePer, bankname, Acountnumber, bankcode, SalesAllow, RegionID, VisitorPer, Postalcode, Econbranch, Accountbranch, Cardnobranch, Shabanumberbranch, Latitude, Longtitude, AccountNumber, CardNumber, ManagerName, GLN, MESSAGE, StartTime, EndTime, RadiusOfRollCall, AllowOfRollCall From  Inventory", Nothing, "InvCode", True, 0, 200, False, False, 3600)
+        adcInventorySource.DataSource = JMPUB.SQLLib.SelectX("Select InvCode, InvName, ADDRESS, DetailCode, InvType, virtualFlag, invClass, Stockflag, Tel, address2, SharePer, bankname, Acountnumber, bankcode, SalesAllow, RegionID, VisitorPer, Postalcode, Econbranch, Accountbranch, Cardnobranch, Shabanumberbranch, Latitude, Longtitude, AccountNumber, CardNumber, ManagerName, GLN, MESSAGE, StartTime, EndTime, RadiusOfRollCall, AllowOfRollCall From  Inventory Where InvType = " & varCallType, Nothing, "InvCode", True, 0, 200, False, False, 3600)
 
         If adcInventorySource.Count > 0 Then
             adcInventorySource.MoveLast()
@@ -432,17 +432,16 @@ Friend Class frmInv
         JMPUB.Pub1.cond = " InvCode = " & Str(Val(InvCode.Text))
         Dim rdoRes As DataTable = JMPUB.SQLLib.UseX("Inventory", JMPUB.Pub1.cond, Nothing, "InvCode", 0, 200, False, 3600)
 
+        If rdoRes.Rows.Count > 0 And cmdIns.Text = "انصراف" Then
+            JMPUB.Message.Msg("اين كد رزرو شده است ", MsgBoxStyle.OkOnly)
+            cmdSave.Enabled = True
+            InvCode.Focus()
+            Exit Sub
+        End If
+
         With adcInventorySource
 
             If rdoRes.Rows.Count = 0 Then
-
-                ' For example, "5" becomes " 6", which Val still reads.
-                RecCount = Str(Val(RecCount) + 1)
-                cmdDel.Enabled = True
-                adcInventory.Visible = True
-                InvCode.Enabled = False
-                Me.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.FromPixelsY(adcInventory.Height, VB6.ScaleMode.Characters))
-                cmdIns.Text = "اضافه"
 
                 ' Text fields have quotes doubled and become NULL when blank. RegionID and
                 ' Postalcode become NULL at or below 0, and SharePer and VisitorPer become 0.
@@ -456,6 +455,14 @@ Friend Class frmInv
                     GoTo Err_cmdSave
 
                 End If
+
+                ' For example, "5" becomes " 6", which Val still reads.
+                RecCount = Str(Val(RecCount) + 1)
+                cmdDel.Enabled = True
+                adcInventory.Visible = True
+                InvCode.Enabled = False
+                Me.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Height) + VB6.FromPixelsY(adcInventory.Height, VB6.ScaleMode.Characters))
+                cmdIns.Text = "اضافه"
 
                 adcInventorySource.DataSource = JMPUB.SQLLib.UseX("Inventory", " InvType = " & varCallType, Nothing, "InvCode", 0, 200, False, 3600)
 
@@ -500,10 +507,10 @@ Friend Class frmInv
                 .DataSource = JMPUB.SQLLib.UseX("Inventory", " InvType = " & varCallType, Nothing, "InvCode", 0, 200, False, 3600)
 
 
-                ' Clearing the grid source first makes it rebind to the new table. After this the
-                ' grid is bound to the table itself rather than to adcInventorySource.
+                ' Clearing the grid source first makes it rebind to the new table. The grid stays
+                ' bound to adcInventorySource.
                 GridInv.DataSource = Nothing
-                GridInv.DataSource = adcInventorySource.DataSource
+                GridInv.DataSource = adcInventorySource
                 Dim iRow As Integer = GVInv.LocateByValue("InvCode", InvCode.Text)
                 GVInv.FocusedRowHandle = iRow
                 GVInv.BestFitColumns()
@@ -584,9 +591,10 @@ Err_cmdSave:
             End If
 
             If Len(TempInvCode) > 0 Then
-                ' Cancel reloads only the row whose code was shown before add mode, so the list
-                ' then holds that single row.
-                adcInventorySource.DataSource = JMPUB.SQLLib.UseX("Inventory", " InvCode = " & Str(Val(TempInvCode)), Nothing, "InvCode", 0, 200, False, 3600)
+                ' Cancel reloads the list and returns to the row whose code was shown before add
+                ' mode.
+                adcInventorySource.DataSource = JMPUB.SQLLib.UseX("Inventory", " InvType = " & varCallType, Nothing, "InvCode", 0, 200, False, 3600)
+                adcInventorySource.Position = adcInventorySource.Find("InvCode", TempInvCode)
                 cmdIns.Focus()
             End If
         End If
@@ -647,10 +655,11 @@ Err_del:
 
             Case Else
                 MsgBox(" Error " & Str(Err.Number) & "Occured.")
+                Exit Function
 
         End Select
-        ' Resumes at the statement after the one that failed. For 3426 and any other number except
-        ' the one above, DeleteF is then set True and the caller commits.
+        ' Resumes at the statement after the one that failed. For 3426, DeleteF is then set True
+        ' and the caller commits.
         Resume Next
 QuitSub:
 
@@ -690,10 +699,6 @@ QuitSub:
         Dim ErrNo As Integer
         Dim SaveFileDialog1 As New SaveFileDialog
         Dim ExcelFilePath As String = ""
-
-        ' This replaces the handler set above, so later errors are skipped and ErrorHandler is
-        ' reached only by falling through.
-        On Error Resume Next
 
         SaveFileDialog1.Filter = "Excel files (*.xlsx)|*.xlsx"
         SaveFileDialog1.Title = "ذخیره فایل اکسل"
