@@ -245,7 +245,7 @@ Errorhandler:
 
         End If
 
-        mseRDNo.Text = Space(6 - Len(adcRDNo.Current("RDNo"))) & adcRDNo.Current("RDNo")
+        mseRDNo.Text = Space(6 - Len(CStr(adcRDNo.Current("RDNo")))) & adcRDNo.Current("RDNo")
 
         Text1.Text = "رديف " & adcRDNo.Position + 1 & " از " & adcRDNo.Count
 
@@ -328,7 +328,7 @@ Errorhandler:
 
         End If
 
-        mseRDNo.Text = Space(6 - Len(adcRDNo.Current("RDNo"))) & adcRDNo.Current("RDNo")
+        mseRDNo.Text = Space(6 - Len(CStr(adcRDNo.Current("RDNo")))) & adcRDNo.Current("RDNo")
 
         Text1.Text = "رديف " & adcRDNo.Position + 1 & " از " & adcRDNo.Count
 
