@@ -115,7 +115,7 @@ Partial Public Class frmGoodInOut
                 End If
                 ' RDNo must have at most six digits, or the Space count goes negative. For
                 ' example, 123 gives "   123".
-                mseRDNo.Text = Space(6 - Len(adcRDNo.Current("RDNo"))) & adcRDNo.Current("RDNo")
+                mseRDNo.Text = Space(6 - Len(CStr(adcRDNo.Current("RDNo")))) & adcRDNo.Current("RDNo")
                 ' The one-based position means this normally reads "1 of 1".
                 Text1.Text = "رديف " & adcRDNo.Position + 1 & " از " & adcRDNo.Count
 
@@ -181,7 +181,7 @@ Partial Public Class frmGoodInOut
                         Exit Sub
                     End If
                 End If
-                mseRDNo.Text = Space(6 - Len(adcRDNo.Current("RDNo"))) & adcRDNo.Current("RDNo")
+                mseRDNo.Text = Space(6 - Len(CStr(adcRDNo.Current("RDNo")))) & adcRDNo.Current("RDNo")
                 Text1.Text = "رديف " & adcRDNo.Position + 1 & " از " & adcRDNo.Count
 
                 mseRDNo_KeyDown(mseRDNo, New KeyEventArgs(Keys.Enter))
