@@ -196,11 +196,13 @@ Public Class InvAccJobsTests
         End Sub)
     End Sub
 
-    ' A new warehouse typed on the warehouses screen is saved; one without a name is refused.
+    ' A new warehouse typed on the warehouses screen is saved; one without a name is refused, and so is one with a taken code (the warehouse shown
+    ' before is kept as it was), and Cancel lists the warehouses again.
     <Fact>
     Public Sub NewWarehouseIsSavedAndOneWithoutNameIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
         SQLLib.ExecuteX("Delete From Inventory Where InvCode = 93")
+        Dim Name1 = CStr(TestDb.Scalar("Select InvName From Inventory Where InvCode = 1"))
         MainTests.FromRibbon("حسابداري انبار", "معرفي شعبه /انبار", Sub(F)
             Dim W = CType(F, frmInv)
             Assert.Empty(Dialogs.Answering(Sub() W.cmdIns.PerformClick()))
@@ -212,6 +214,15 @@ Public Class InvAccJobsTests
             W.InvName.Text = "انبار قطعات"
             Assert.Empty(Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
             Assert.Equal("انبار قطعات|1001|1|1", String.Join("|", SQLLib.SelectX("Select InvName, DetailCode, InvType, invClass From Inventory Where InvCode = 93").Rows(0).ItemArray))
+            Dialogs.Answering(Sub() W.cmdIns.PerformClick())
+            W.InvCode.Text = "93"
+            W.InvName.Text = "انبار تكراري"
+            W.DetailCode.Text = "1001"
+            W.txtSharePer.Text = "0"
+            Assert.Contains("اين كد رزرو شده است ", Dialogs.Answering(Sub() W.cmdSave.PerformClick()))
+            Assert.Equal({Name1, "انبار قطعات"}, SQLLib.SelectX("Select InvName From Inventory Where InvCode In (1, 93) Order By InvCode").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).ToArray())
+            Dialogs.Answering(Sub() W.cmdIns.PerformClick())
+            Assert.NotEqual(-1, CType(Members.Field(W, "_adcInventorySource"), BindingSource).Find("InvCode", 93))
         End Sub)
         SQLLib.ExecuteX("Delete From Inventory Where InvCode = 93")
     End Sub
