@@ -398,7 +398,7 @@ ErrLbl:
                 CurrentCommandX.Dispose()
             End If
             If TypeOf Err.GetException Is Data.Odbc.OdbcException Then
-                ExecuteX = -1 * CType(Err.GetException, Data.Odbc.OdbcException).ErrorCode
+                ExecuteX = CType(Err.GetException, Data.Odbc.OdbcException).ErrorCode
             End If
         Else
             If Not (CurrentDataAdapter Is Nothing Or CurrentCommand Is Nothing) Then

@@ -92,8 +92,8 @@ L5:
     End Sub
 
     ''' <summary>
-    ''' Returns the affected row count on success. On failure it returns -2, or the negated
-    ''' SqlException.Number or OdbcException.ErrorCode, so 547 becomes -547. UseSecondCnn selects
+    ''' Returns the affected row count on success. On failure it returns -2, the negated
+    ''' SqlException.Number (547 becomes -547), or OdbcException.ErrorCode (a negative HRESULT). UseSecondCnn selects
     ''' the ODBC connection MyCn2; otherwise the SqlClient connection MyCn is used.
     ''' </summary>
     Private Function ExecuteX(ByRef cmd As String, Optional ByRef MsgFlag As Boolean = False, Optional ByRef pTimeOut As Integer = 200, Optional ByRef UseSecondCnn As Boolean = False, Optional ByRef cmdMsgFlag As Boolean = True, Optional ByRef ErrLevel As Short = 0, Optional ByRef OwnTrans As System.Data.IDbTransaction = Nothing) As Integer
@@ -176,7 +176,7 @@ ErrL:
 
             End If
             If (TypeOf Err.GetException() Is Odbc.OdbcException) Then
-                Result = -1 * DirectCast(Err.GetException(), Odbc.OdbcException).ErrorCode
+                Result = DirectCast(Err.GetException(), Odbc.OdbcException).ErrorCode
             End If
         Else
             If Not (TmpDataAdapter2 Is Nothing Or TmpCommand2 Is Nothing) Then
