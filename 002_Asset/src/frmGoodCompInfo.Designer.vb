@@ -132,7 +132,7 @@ Partial Class frmGoodCompInfo
         Me.Name = "frmGoodCompInfo"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "اطلاعات تكميلي كالا"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -139,7 +139,7 @@ Partial Class frmVOCSendMsg
         Me.Name = "frmVOCSendMsg"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "ارسال پيام"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -330,7 +330,7 @@ Partial Class frmUnitPricing
         Me.MinimizeBox = False
         Me.Name = "frmUnitPricing"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "فرم قيمت گذاري جديد"
         Me.Frame1.ResumeLayout(False)
         Me.Frame1.PerformLayout()

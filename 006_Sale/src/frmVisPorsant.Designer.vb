@@ -2330,7 +2330,7 @@ Partial Class frmVisPorsant
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Margin = New System.Windows.Forms.Padding(2)
         Me.Name = "frmVisPorsant"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "پورسانت ویزیتورها"
         Me.SplitMain.Panel1.ResumeLayout(False)
         Me.SplitMain.Panel2.ResumeLayout(False)

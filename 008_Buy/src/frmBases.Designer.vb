@@ -170,7 +170,7 @@ Partial Class frmBases
         Me.MinimizeBox = False
         Me.Name = "frmBases"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = " "
         CType(Me.Report1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BaseGrid, System.ComponentModel.ISupportInitialize).EndInit()

@@ -612,7 +612,7 @@ Partial Class frmGRDEst
 		Me.Name = "frmGRDEst"
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.ShowInTaskbar = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.Text = "ارزيابي رسيد"
 		Me.ssfTot.ResumeLayout(False)
 		Me.ssfTot.PerformLayout()

@@ -66,7 +66,7 @@ Partial Class frmPricingView
         Me.MinimizeBox = False
         Me.Name = "frmPricingView"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "ليست قيمت گذاريها"
         CType(Me.fgTree, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -165,7 +165,7 @@ Partial Class frmAstIdentDetailAllow
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
         Me.RightToLeftLayout = True
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = " تعيين  طبقات مجاز براي انواع ورود و خروج"
         CType(Me.vsfGoodList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

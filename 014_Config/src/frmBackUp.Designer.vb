@@ -46,7 +46,7 @@ Partial Class frmBackUp
 		Me.ClientSize = New System.Drawing.Size(423, 80)
 		Me.Location = New System.Drawing.Point(3, 22)
 		Me.MaximizeBox = False
-		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+		Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
 		Me.MinimizeBox = False
 		Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
 		Me.ShowInTaskbar = False

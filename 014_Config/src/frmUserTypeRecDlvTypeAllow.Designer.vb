@@ -141,7 +141,7 @@ Partial Class frmUserTypeRecDlvTypeAllow
         Me.MinimizeBox = False
         Me.Name = "frmUserTypeRecDlvTypeAllow"
         Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultBounds
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.WindowsDefaultLocation
         Me.Text = "تعيين دسترسي رسيد / تحويلها به گروه كاربران"
         CType(Me.flxList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
