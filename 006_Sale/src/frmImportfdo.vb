@@ -50,13 +50,7 @@ Public Class frmImportfdo
 
         Dim Rt As Integer
         Rt = SQLLib.ExecuteX(" Delete from  FDO_DrugListPrice ", False, 200, False, True, 0, Tr)
-        If Rt < 0 Then
-            Tr.Rollback()
-            MyC.Close()
-            MsgBox("خطا در بازخوانی اطلاعات")
-            ScreenRestored()
-            Exit Sub
-        End If
+        If Rt < 0 Then GoTo ImportFailed
 
         Dim sql As String = "Insert Into FDO_DrugListPrice( "
         ' Lets the wait label and progress bar repaint before the long loop.
@@ -79,13 +73,7 @@ Public Class frmImportfdo
                 sql = sql & "'" & Replace(Trim(DR(0)), "'", "''") & "','" & Replace(Trim(DR(1)), "'", "''") & "'," & Str(Val(DR(2))) & ",'" & Replace(Replace(DR(3), ".", "13"), "'", "''") & "','" & Replace(Trim(Tools.NullCheck(DR(4), "")), "'", "''") & "','" & Replace(Trim(Tools.NullCheck(DR(5), "")), "'", "''") & "')"
 
                 Rt = SQLLib.ExecuteX(sql, False, 200, False, True, 0, Tr)
-                If Rt < 0 Then
-                    Tr.Rollback()
-                    MyC.Close()
-                    MsgBox("خطا در بازخوانی اطلاعات")
-                    ScreenRestored()
-                    Exit Sub
-                End If
+                If Rt < 0 Then GoTo ImportFailed
             End If
 
             i += 1
@@ -94,6 +82,13 @@ Public Class frmImportfdo
         ScreenRestored()
         MyC.Close()
         MsgBox("انتقال با موفقیت انجام شد")
+        Exit Sub
+        ' A failed delete or insert: nothing of the import is kept.
+ImportFailed:
+        Tr.Rollback()
+        MyC.Close()
+        MsgBox("خطا در بازخوانی اطلاعات")
+        ScreenRestored()
     End Sub
 
     Private Sub frmImportfdo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
