@@ -26,7 +26,7 @@ Friend Class frmDocArticle
         ' The table is emptied first, so the grid's rows become the whole stored list; the delete and
         ' the inserts share one transaction, so a failure rolls them all back.
         Dim Tr As SqlClient.SqlTransaction = JMPUB.Pub1.MyCn.BeginTransaction
-        If ExecuteX("DELETE FROM A_ArticleIdent") < 0 Then Tr.Rollback() : Exit Sub
+        If ExecuteX("DELETE FROM A_ArticleIdent", , , , , , Tr) < 0 Then Tr.Rollback() : Exit Sub
 
         For i = 1 To dgArticle.Rows - 1
             If Trim(dgArticle.Item(i, 0)) = "" Then
@@ -34,7 +34,7 @@ Friend Class frmDocArticle
                 ' Doubling apostrophes keeps quotes inside the literal: O'Neil becomes 'O''Neil'.
                 strSQL = " INSERT INTO A_ArticleIdent (ArticleDesc) VALUES('" + Replace(dgArticle.Item(i, 0), "'", "''") + "')"
                 ' The first failed insert ends the loop.
-                If ExecuteX(strSQL) < 0 Then GoTo err_trans
+                If ExecuteX(strSQL, , , , , , Tr) < 0 Then GoTo err_trans
             End If
         Next i
         Tr.Commit()
