@@ -116,19 +116,15 @@ Friend Class frmCalculatePricing
         flxGoodsView.set_Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, 1, 1, flxGoodsView.Rows - 1, flxGoodsView.Cols - 1, clrReset)
         ErrTbl.Rows.Clear()
 
-        If Not FillGoodDays(1, ErrMsg) Then
-            flxGoodsView.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
-            flxGoodDays.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
-            Me.Cursor = Cursors.Default
-            Exit Sub
-        End If
+        Dim Filled As Boolean = FillGoodDays(1, ErrMsg)
 
         flxGoodsView.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
         flxGoodDays.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
+        Me.Cursor = Cursors.Default
+        If Not Filled Then Exit Sub
 
         cmdCalculate.Enabled = True
         flxGoodsView = Nothing
-        Me.Cursor = Cursors.Default
         Exit Sub
 EndofSub:
         DevTools.QueryErrors(False)
