@@ -152,7 +152,7 @@ Friend Class frmInvVerify_Ins_single
 				' same good and warehouse.
 				.DataSource = SelectX("select I.* , S.stock as Stock " & _
 									  "from I_vwInvVerify I " & _
-									  "	inner join I_toDateStock(" & Val(txtFinancYear.Text) & " , 999999 ) s on s.GoodCode = i.GoodCode and s.invCode = i.InvCode " & _
+									  "	inner join I_toDateStock(" & Val(txtFinancYear.Text) & " , " & IsDateFrom & " ) s on s.GoodCode = i.GoodCode and s.invCode = i.InvCode " & _
 									  "where " & wh, Nothing, "TagNo", True, 0, 200, False, False, 3600)
 			End With
 			' The criteria are locked once data is loaded, so the list cannot drift from the
