@@ -246,10 +246,10 @@ Friend Class frmLcnAllocate
                         Next
 
                         .TextMatrix(i + j, .ColIndex("batchNo")) = fgList.TextMatrix(row, clBatchNo)
-                        ' The BatchYear column of the parent grid receives the location code.
-                        .TextMatrix(i + j, .ColIndex("BatchYear")) = fgList.TextMatrix(row, clLcnCode)
+                        ' The LcnCodeS column of the parent grid receives the location code.
+                        .TextMatrix(i + j, .ColIndex("LcnCodeS")) = fgList.TextMatrix(row, clLcnCode)
                         .TextMatrix(i + j, .ColIndex("Stock")) = fgList.TextMatrix(row, clStock)
-                        .TextMatrix(i + j, .ColIndex("Amount")) = fgList.TextMatrix(row, clAmount)
+                        .TextMatrix(i + j, .ColIndex("Amount")) = fgList.ValueMatrix(row, clAmount) * UnitsRaio
                         If secondAmountFlag Then
                             ' SecondAmount is filled only when the parent grid shows that column.
                             .TextMatrix(i + j, .ColIndex("SecondAmount")) = .ValueMatrix(i + j, .ColIndex("Amount")) / UnitsRaio
@@ -258,7 +258,7 @@ Friend Class frmLcnAllocate
 
                 Next
 
-                If .ValueMatrix(.Row, clAmount) <> 0 Then .RemoveItem(.Row)
+                If .ValueMatrix(.Row, .ColIndex("Amount")) <> 0 Then .RemoveItem(.Row)
             End With
 
             Me.Close()
