@@ -51,7 +51,7 @@ Friend Class frmLocationTree
         Dim StrSelectLcnID As String
 
         Dim TLcn As DataTable
-        If (CurNode IsNot Nothing) And CurNode.Name <> "0" Then
+        If (CurNode IsNot Nothing) AndAlso CurNode.Name <> "0" Then
             StrSelectLcnID = CurNode.Name
             TLcn = UseX("I_Location", "LcnID=" & StrSelectLcnID, Nothing, "", 0, 200, False, 3601)
             If pLcnType = DevTools.LcnType.LcnCell Then
@@ -223,20 +223,21 @@ Friend Class frmLocationTree
                 Tstr = "UPDATE I_Location SET LcnPID=NULL  WHERE LcnID=" & ClipNode.Name
                 SQLLib.ExecuteX(Tstr)
             Else
-                Tstr = "UPDATE I_Location SET PGId=" & CurNode.Name & " WHERE GId=" & ClipNode.Name
+                Tstr = "UPDATE I_Location SET LcnPID=" & CurNode.Name & " WHERE LcnID=" & ClipNode.Name
                 SQLLib.ExecuteX(Tstr)
             End If
             TreeView1.Nodes.Remove(ClipNode)
         Else
-            X = UseX("I_Location", "GId=" & CurNode.Name, Nothing, "", 0, 200, False, 3600).CreateDataReader
+            X = UseX("I_Location", "LcnID=" & CurNode.Name, Nothing, "", 0, 200, False, 3600).CreateDataReader
             If CurNode.Name = "0" Then
-                TID = RecordClip.Rows(0).Item("GCode") & ",'" & RecordClip.Rows(0).Item("GName") & "',NULL," & Str(pLcnType) & ")"
-                Tstr = "INSERT INTO I_Location (GCode,GName,PGId,CatType,Capacity,Logo) VALUES (" & _
-                        RecordClip.Rows(0).Item("GCode") & ",'" & Replace(RecordClip.Rows(0).Item("GName").ToString(), "'", "''") & "',NULL," & Str(pLcnType) & ",Null,Null" & ")"
+                TID = RecordClip.Rows(0).Item("LcnCode") & ",'" & RecordClip.Rows(0).Item("LcnName") & "',NULL," & Str(pLcnType) & ")"
+                Tstr = "INSERT INTO I_Location (LcnCode,LcnName,LcnPID,LcnType,Capacity,Logo) VALUES (" & _
+                        RecordClip.Rows(0).Item("LcnCode") & ",'" & Replace(RecordClip.Rows(0).Item("LcnName").ToString(), "'", "''") & "',NULL," & Str(pLcnType) & ",Null,Null" & ")"
                 SQLLib.ExecuteX(Tstr)
             Else
-                Tstr = "INSERT INTO I_Location (GCode,GName,PGId,CatType,Capacity,Logo) VALUES (" & _
-                                      RecordClip.Rows(0).Item("GCode") & ",'" & Replace(RecordClip.Rows(0).Item("GName").ToString(), "'", "''") & "'," & X.Item("GId") & Str(pLcnType) & "," & _
+                X.Read()
+                Tstr = "INSERT INTO I_Location (LcnCode,LcnName,LcnPID,LcnType,Capacity,Logo) VALUES (" & _
+                                      RecordClip.Rows(0).Item("LcnCode") & ",'" & Replace(RecordClip.Rows(0).Item("LcnName").ToString(), "'", "''") & "'," & X.Item("LcnID") & "," & Str(pLcnType) & "," & _
                                       IIf(Trim(RecordClip.Rows(0).Item("Capacity")) = "", "NULL", "'" & Replace(Trim(RecordClip.Rows(0).Item("Capacity")), "'", "''") & "'") & "," & _
                                       IIf(Trim(RecordClip.Rows(0).Item("Logo")) = "", "NULL", "'" & Replace(Trim(RecordClip.Rows(0).Item("Logo")), "'", "''") & "'") & ")"
                 SQLLib.ExecuteX(Tstr)
@@ -246,7 +247,7 @@ Friend Class frmLocationTree
             RecordClip.Dispose()
             '-----------
         End If
-        If RstLocation.Count > 0 Then
+        If RstLocation Is Nothing OrElse RstLocation.Count > 0 Then
             TreeView1.BeginUpdate()
             TreeView1.Nodes.Clear()
             TreeView1.Nodes.Add("0", (JMPUB.Pub1.rsConfig(0)("CompanyName") + " ● " + JMPUB.Pub1.rsConfig(0)("companyShareType")), 1)
@@ -461,15 +462,13 @@ Friend Class frmLocationTree
                 Return False
             End If
         Else
-            While n.Nodes.Count > 0
-                For Each node As TreeNode In n.Nodes
-                    If node.Name = _LcnID.ToString Then
-                        Return True
-                    Else
-                        n = node
-                    End If
-                Next node
-            End While
+            For Each node As TreeNode In n.Nodes
+                If node.Name = _LcnID.ToString Then
+                    Return True
+                ElseIf FindNode(node) Then
+                    Return True
+                End If
+            Next node
             Return False
         End If
     End Function
