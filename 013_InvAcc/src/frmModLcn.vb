@@ -60,11 +60,11 @@ Friend Class frmModLcn
             Exit Function
         End If
 
-        ' State_ 2 is add and 3 is edit. The duplicate check runs only when adding, so an edited
-        ' row can keep its own code. Apostrophes are doubled for the SQL literal.
-        If State_ = 2 Then 'Add Mode
+        ' State_ 2 is add and 3 is edit. In edit mode the row being edited is left out of the
+        ' duplicate check, so it can keep its own code. Apostrophes are doubled for the SQL literal.
+        If State_ = 2 Or State_ = 3 Then 'Add or Edit Mode
 
-            Dim strSelect = " select * from dbo.I_Location where LcnCode='" & Replace(Me.LcnCode.Text, "'", "''") & "'"
+            Dim strSelect = " select * from dbo.I_Location where LcnCode='" & Replace(Me.LcnCode.Text, "'", "''") & "'" & IIf(State_ = 3, " and LcnID<>" & cNode_.Name, "")
 
             Dim rs As DataTable
             rs = SQLLib.SelectX(strSelect)
@@ -94,7 +94,9 @@ Friend Class frmModLcn
             Dim arrImage() As Byte = New Byte() {}
             arrImage = CType(rs.Rows(0)("LcnBarCode"), Byte())
             Dim mst As New MemoryStream(arrImage)
-            ImgBarcode.Image = Image.FromStream(mst)
+            Using tmp As Image = Image.FromStream(mst)
+                ImgBarcode.Image = New Bitmap(tmp)
+            End Using
             mst.Close()
             mst.Dispose()
         End If
@@ -253,7 +255,7 @@ Friend Class frmModLcn
                 ' In add mode cNode_ is the parent, so its Name becomes LcnPID, with "0" stored as
                 ' NULL. Non-numeric dimensions are stored as NULL. The barcode starts as NULL and
                 ' is saved only through InsertPicure.
-                strSql = "INSERT INTO I_Location " & "(LcnCode,LcnName,InvCode,LcnType,LcnLength,LcnWidth,LcnHeight,LcnBarCode,LcnPID,LcnActive) " & "VALUES ('" & Replace(Me.LcnCode.Text, "'", "''") & "','" & Replace(Me.LcnName.Text, "'", "''") & "'," & CmbInvCode.SelectedValue & "," & Str(Me.CmbLcnType.SelectedIndex) & "," & IIf(Not IsNumeric(txtLength.Text), "NULL", txtLength.Text) & "," & IIf(Not IsNumeric(txtWidth.Text), "NULL", txtWidth.Text) & "," & IIf(Not IsNumeric(txtHeight.Text), "NULL", Me.txtHeight.Text) & ",NULL," & IIf(cNode_.Name = "0", "NULL", cNode_.Name) & "," & IIf(ChkActive.Checked, "1", "0") & ")"
+                strSql = "INSERT INTO I_Location " & "(LcnCode,LcnName,InvCode,LcnType,LcnLength,LcnWidth,LcnHeight,LcnBarCode,LcnPID,LcnActive) " & "VALUES ('" & Replace(Me.LcnCode.Text, "'", "''") & "','" & Replace(Me.LcnName.Text, "'", "''") & "'," & CmbInvCode.SelectedValue & "," & Str(Me.CmbLcnType.SelectedIndex) & "," & If(Not IsNumeric(txtLength.Text), "NULL", Str(CDbl(txtLength.Text))) & "," & If(Not IsNumeric(txtWidth.Text), "NULL", Str(CDbl(txtWidth.Text))) & "," & If(Not IsNumeric(txtHeight.Text), "NULL", Str(CDbl(Me.txtHeight.Text))) & ",NULL," & IIf(cNode_.Name = "0", "NULL", cNode_.Name) & "," & IIf(ChkActive.Checked, "1", "0") & ")"
 
                 proc_name = SQLLib.ExecuteX(strSql)
                 ' A negative result from ExecuteX counts as a failure. The wait cursor stays on
@@ -263,9 +265,9 @@ Friend Class frmModLcn
             Case 3 'Edit Mode
                 strSql = "UPDATE I_Location SET LcnCode='" & Replace(Me.LcnCode.Text, "'", "''") & "',LcnName='" & Replace(Me.LcnName.Text, "'", "''") & "' ,InvCode ="
 
-                strSql = strSql & CmbInvCode.SelectedValue & ",LcnType =" & Str(Me.CmbLcnType.SelectedIndex) & ",LcnLength=" & IIf(Not IsNumeric(Trim(txtLength.Text)), "NULL", Trim(txtLength.Text))
+                strSql = strSql & CmbInvCode.SelectedValue & ",LcnType =" & Str(Me.CmbLcnType.SelectedIndex) & ",LcnLength=" & If(Not IsNumeric(Trim(txtLength.Text)), "NULL", Str(CDbl(Trim(txtLength.Text))))
 
-                strSql = strSql & ",LcnWidth=" & IIf(Not IsNumeric(Trim(txtWidth.Text)), "NULL", Trim(txtWidth.Text)) & ",LcnHeight=" & IIf(Not IsNumeric(Trim(txtHeight.Text)), "NULL", Trim(txtHeight.Text)) & ",LcnActive=" & IIf(ChkActive.Checked, "1", "0") & " WHERE LcnID=" & cNode_.Name
+                strSql = strSql & ",LcnWidth=" & If(Not IsNumeric(Trim(txtWidth.Text)), "NULL", Str(CDbl(Trim(txtWidth.Text)))) & ",LcnHeight=" & If(Not IsNumeric(Trim(txtHeight.Text)), "NULL", Str(CDbl(Trim(txtHeight.Text)))) & ",LcnActive=" & IIf(ChkActive.Checked, "1", "0") & " WHERE LcnID=" & cNode_.Name
 
                 proc_name = SQLLib.ExecuteX(strSql)
                 If proc_name < 0 Then GoTo RowErrHandler
@@ -313,6 +315,11 @@ RowErrHandler:
         Dim rs As DataTable
         InsertPicure = True
         On Error GoTo ErrHandler
+        ' In add mode cNode_ is the parent and the new row has no LcnID yet.
+        If State_ = 2 Then
+            InsertPicure = False
+            Exit Function
+        End If
         insertImage.CommandType = CommandType.StoredProcedure
         insertImage.Parameters.Add(New SqlClient.SqlParameter("@PCode", SqlDbType.Int, 0))
         insertImage.Parameters.Add(New SqlClient.SqlParameter("@Photo", SqlDbType.Image, Integer.MaxValue))
@@ -366,6 +373,10 @@ ErrHandler:
 
     End Sub
     Private Sub CmdBarCode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdBarCode.Click
+        If Not IsNumeric(txtBarcodeWidths.Text) Or Not IsNumeric(txtBarcodeHeigth.Text) Then
+            MsgBox("خطا بارکد تولید نشد")
+            Exit Sub
+        End If
         If InsertPicure(CreateQrCode(Me.LcnCode.Text + " ● " + Me.LcnName.Text)) Then
             MsgBox("بارکد تولید و ذخیره گردید")
         Else
@@ -431,6 +442,7 @@ ErrHandler:
         BrCodeControl.DrawToBitmap(j, e.PageBounds)
 
         e.Graphics.DrawImage(j, e.PageBounds)
+        j.Dispose()
         ' Each label prints on a single page.
         e.HasMorePages = False
     End Sub
