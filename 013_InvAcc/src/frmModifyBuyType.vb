@@ -131,8 +131,8 @@ Friend Class frmModifyBuyType
         strMsg = "Inv_ChangeAmaniToGhatiProcess " & _
             "@FDate  =" & DateConvert.DtoN(mseFromDate.Text).ToString & " , @TDate =" & _
         DateConvert.DtoN(mseToDate.Text).ToString & ",@DetailCode  =" & DetailAccCode.Text & ", @DirMode   =" & (CmbType.SelectedIndex + 1).ToString & ", @OnlyUpdateDateRange  =" & _
-        IIf(RadLock.SelectedIndex = 0, "1", "0") & ",@UpdateManualDoc   =" & IIf(chkManualDocs.Checked = True, "1", "0") & ",@RDNo   =" & IIf(TxtRDNo.Text.Trim = "", "NULL", TxtRDNo.Text) & ",@GoodCode =" & _
-         IIf(TxtGoodCode.Text.Trim = "", "NULL", "'" & TxtGoodCode.Text & "'") & " ,@BatchNo =" & IIf(TxtBatchNo.Text.Trim = "", "NULL", TxtBatchNo.Text) & ", @BatchYear =" & IIf(TxtBatchYear.Text.Trim = "", "NULL", "'" & TxtBatchYear.Text & "'")
+        IIf(RadLock.SelectedIndex = 0, "1", "0") & ",@UpdateManualDoc   =" & IIf(chkManualDocs.Checked = True, "1", "0") & ",@RDNo   =" & IIf(RadLock.SelectedIndex <> 2 Or TxtRDNo.Text.Trim = "", "NULL", TxtRDNo.Text) & ",@GoodCode =" & _
+         IIf(RadLock.SelectedIndex <> 3 Or TxtGoodCode.Text.Trim = "", "NULL", "'" & TxtGoodCode.Text & "'") & " ,@BatchNo =" & IIf(RadLock.SelectedIndex <> 3 Or TxtBatchNo.Text.Trim = "", "NULL", TxtBatchNo.Text) & ", @BatchYear =" & IIf(RadLock.SelectedIndex <> 3 Or TxtBatchYear.Text.Trim = "", "NULL", "'" & TxtBatchYear.Text & "'")
 
         lngRowAffected = SQLLib.ExecuteX(strMsg, False, 200, False, True, 0, Nothing)
 
@@ -246,8 +246,8 @@ Acc_Chk_TypeNo_Exit:
     Private Sub RadLock_EditValueChanged(sender As Object, e As EventArgs) Handles RadLock.EditValueChanged
 
         ' The fourth item's value is Nothing, so the code goes by index, not by EditValue.
-        ' Disabling a box keeps any text already in it, and cmdOK still sends non-blank values
-        ' whatever the option.
+        ' Disabling a box keeps any text already in it, but cmdOK sends only the values of the
+        ' boxes that the chosen option enables.
         Select Case RadLock.SelectedIndex
             Case 0
                 TxtRDNo.Enabled = False
