@@ -37,7 +37,7 @@ Partial Friend Class frmNewgroup
             ' When unchecked, the group goes under parentGroupId if it is above 0. When checked,
             ' it always goes at top level with a null parentid.
             If Me.Check1.CheckState = 0 Then
-                Sql = " select max(groupid)as maxid from z_reportgroup  "
+                Sql = " select isnull(max(groupid),0)as maxid from z_reportgroup  "
                 BigDs = SQLLib.SelectX(Sql, Nothing, "", True, 0, 200, False, False, 3600)
                 ' The new id is the current max groupid plus 1, for example 41 gives 42.
                 id = BigDs.Rows(0).Item("MaxID") + 1
@@ -56,7 +56,7 @@ Partial Friend Class frmNewgroup
 
 
             Else
-                Sql = " select max(groupid)as maxid from z_reportgroup  "
+                Sql = " select isnull(max(groupid),0)as maxid from z_reportgroup  "
                 BigDs = SQLLib.SelectX(Sql, Nothing, "", True, 0, 200, False, False, 3600)
                 id = BigDs.Rows(0).Item("MaxID") + 1
 
