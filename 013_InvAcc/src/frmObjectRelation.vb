@@ -88,7 +88,7 @@ Partial Public Class frmObjectRelation
 
     End Sub
     Private Sub cmbType_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbType.KeyPress
-        If Char.GetNumericValue(e.KeyChar) = 13 Then
+        If AscW(e.KeyChar) = 13 Then
             SendKeys.Send("{tab}")
         End If
 
@@ -139,6 +139,7 @@ Partial Public Class frmObjectRelation
         cmdRetrive.Enabled = True
         Exit Sub
 errHand:
+        MsgBox(Err.Description)
     End Sub
 
     ''' <summary>
@@ -273,13 +274,13 @@ errHand:
 
             .MergeCells = C1.Win.C1FlexGrid.Classic.MergeSettings.flexMergeRestrictColumns
 
-            ' The header constants are used here. For columns 1 to 4 they have the same values as
+            ' The header constants are used for the merge columns. For columns 1 to 4 they have the same values as
             ' the cl_D_ ones.
             .MergeCol(clCharacter) = True
             .MergeCol(clType) = True
             .MergeCol(clDesc) = True
             .MergeCol(clFNumber) = True
-            .ColHidden(clStatus) = True
+            .ColHidden(cl_D_Status) = True
 
 
         End With
