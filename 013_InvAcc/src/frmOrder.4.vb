@@ -208,10 +208,10 @@ Partial Friend Class frmOrder
         End If
         ' 13 is the Enter key code. It is tested separately from F2, but one key press can match
         ' only one of them.
-        If KeyCode = 13 Then
-            ' CInt needs the box to hold a whole number. Empty or non-numeric text throws
-            ' InvalidCastException, and values beyond Integer range throw OverflowException. A
-            ' fraction is rounded to even, so "12.5" becomes 12 and "13.5" becomes 14.
+        If KeyCode = 13 AndAlso IsNumeric(OrderDetail.Text) Then
+            ' The lookup runs on Enter only when the box holds a number. Values beyond Integer
+            ' range throw OverflowException at CInt, and a fraction is rounded to even, so
+            ' "12.5" becomes 12 and "13.5" becomes 14.
             Call RetDetailDesc(CInt(OrderDetail.Text), DetailAccDesc.Text)
         End If
         ' DownKey runs after the search or lookup, so the description is filled in before the key
@@ -277,9 +277,9 @@ Partial Friend Class frmOrder
             Call Dsc_Srch.DscSrch(enmSearchCode.ModeAcc, PCompanyCode, PCompanyDesc, CallTypeEnum.Normal, "", enmSystemCode.None, 0, 0, DevTools.DataLoadType.Common)
             PCompanyCode.Focus()
         End If
-        If KeyCode = 13 Then
-            ' The same whole-number rule as OrderDetail applies: blank or non-numeric text throws
-            ' at CInt.
+        If KeyCode = 13 AndAlso IsNumeric(PCompanyCode.Text) Then
+            ' The same whole-number rule as OrderDetail applies: blank or non-numeric text skips
+            ' the lookup.
             Call RetDetailDesc(CInt(PCompanyCode.Text), PCompanyDesc.Text)
         End If
         ' The lookup comes before DownKey, so navigation on Enter happens with the description
@@ -445,8 +445,8 @@ Partial Friend Class frmOrder
             Call Dsc_Srch.DscSrch(enmSearchCode.ModeAcc, POpenBankCode, POpenBankDesc, CallTypeEnum.Normal, "", enmSystemCode.None, 0, 0, DevTools.DataLoadType.Common)
             POpenBankCode.Focus()
         End If
-        If KeyCode = 13 Then
-            ' POpenBankCode must hold a whole number when Enter is pressed, or CInt throws.
+        If KeyCode = 13 AndAlso IsNumeric(POpenBankCode.Text) Then
+            ' The lookup runs on Enter only when POpenBankCode holds a number.
             Call RetDetailDesc(CInt(POpenBankCode.Text), POpenBankDesc.Text)
         End If
         ' The lookup runs before DownKey passes the key on.
@@ -516,8 +516,8 @@ Partial Friend Class frmOrder
             Call Dsc_Srch.DscSrch(enmSearchCode.ModeAcc, PShortCutCompanyCode, PShortCutCompanyDesc, CallTypeEnum.Normal, "", enmSystemCode.None, 0, 0, DevTools.DataLoadType.Common)
             PShortCutCompanyCode.Focus()
         End If
-        If KeyCode = 13 Then
-            ' PShortCutCompanyCode must hold a whole number when Enter is pressed, or CInt throws.
+        If KeyCode = 13 AndAlso IsNumeric(PShortCutCompanyCode.Text) Then
+            ' The lookup runs on Enter only when PShortCutCompanyCode holds a number.
             Call RetDetailDesc(CInt(PShortCutCompanyCode.Text), PShortCutCompanyDesc.Text)
         End If
         ' The lookup runs before DownKey passes the key on.
@@ -587,8 +587,8 @@ Partial Friend Class frmOrder
             Call Dsc_Srch.DscSrch(enmSearchCode.ModeAcc, tCompanyCode, tCompanyDesc, CallTypeEnum.Normal, "", enmSystemCode.None, 0, 0, DevTools.DataLoadType.Common)
             tCompanyCode.Focus()
         End If
-        If KeyCode = 13 Then
-            ' tCompanyCode must hold a whole number when Enter is pressed, or CInt throws.
+        If KeyCode = 13 AndAlso IsNumeric(tCompanyCode.Text) Then
+            ' The lookup runs on Enter only when tCompanyCode holds a number.
             Call RetDetailDesc(CInt(tCompanyCode.Text), tCompanyDesc.Text)
         End If
         ' The lookup runs before DownKey passes the key on.
@@ -681,8 +681,8 @@ Partial Friend Class frmOrder
             ' Focus returns to tLeaveCompany after the search, so Enter can then fetch the name.
             tLeaveCompany.Focus()
         End If
-        If KeyCode = 13 Then
-            ' tLeaveCompany must hold a whole number when Enter is pressed, or CInt throws.
+        If KeyCode = 13 AndAlso IsNumeric(tLeaveCompany.Text) Then
+            ' The lookup runs on Enter only when tLeaveCompany holds a number.
             Call RetDetailDesc(CInt(tLeaveCompany.Text), tLeaveCompanyname.Text)
         End If
         ' The lookup runs before DownKey passes the key on.
