@@ -4,8 +4,11 @@ Friend Class frmPricingView
 	Inherits DevExpress.XtraEditors.XtraForm
 	
 	Public Sub outcall(ByRef pRD_UID As Integer)
-        On Error Resume Next
-		JMPUB.Tools.ReportFGOLE("C_vwGoodRDPriceDesc", fgTree, "RD_UID = " & pRD_UID, False, True, False, -1, 1, Nothing, "")
+		Try
+			If Not JMPUB.Tools.ReportFGOLE("C_vwGoodRDPriceDesc", fgTree, "RD_UID = " & pRD_UID, False, True, False, -1, 1, Nothing, "") Then DevTools.QueryErrors(False)
+		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+		End Try
 	End Sub
 	Private Sub frmPricingView_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Deactivate
         On Error Resume Next
