@@ -35,17 +35,20 @@ Friend Class frmProductMaterialFix
             Dim Row As Short
             .Redraw = RedrawSettings.flexRDNone
             If chkCheckedAll.CheckState = System.Windows.Forms.CheckState.Checked Then
+                If ExecuteX(" Update #inaStandardGoods set Checked = 1 Where Abs(Diff) > " & Str(Tolerence), , , , , 2) < 0 Then QueryErrors()
+                TickedNumber_ = 0
                 For Row = 1 To .Rows - 1
                     ' Same rule as BeforeEdit: rows within tolerance are never ticked.
-                    If Math.Abs(CDbl(.get_TextMatrix(Row, 6))) > Tolerence Then
+                    If Math.Abs(.get_ValueMatrix(Row, 6)) > Tolerence Then
                         .set_TextMatrix(Row, 1, "-1")
+                        TickedNumber_ = TickedNumber_ + 1
                     End If
                 Next
-                TickedNumber_ = .Rows - 2
-                cmdCalc.Enabled = True
+                cmdCalc.Enabled = TickedNumber_ > 0
             ElseIf chkCheckedAll.CheckState = System.Windows.Forms.CheckState.Unchecked Then
+                If ExecuteX(" Update #inaStandardGoods set Checked = 0 ", , , , , 2) < 0 Then QueryErrors()
                 For Row = 1 To .Rows - 1
-                    If Math.Abs(CDbl(.get_TextMatrix(Row, 6))) > Tolerence Then
+                    If Math.Abs(.get_ValueMatrix(Row, 6)) > Tolerence Then
                         .set_TextMatrix(Row, 1, "0")
                     End If
                 Next
@@ -147,7 +150,7 @@ QueryErr:
         ' -1 becomes bit 1.
         SqlStr = " " & _
                 " Update #inaStandardGoods set Checked= " & IIf(CDbl(Trim(FlxProduct.ValueMatrix(EventArgs.Row, cl_Checked))) = -1, "1", "0") & _
-                " Where ProdCode Like '" & Replace(Trim(FlxProduct.TextMatrix(EventArgs.Row, cl_ProdCode)), "'", "''") & "'"
+                " Where ProdCode = '" & Replace(Trim(FlxProduct.TextMatrix(EventArgs.Row, cl_ProdCode)), "'", "''") & "'"
         If ExecuteX(SqlStr, , , , , C1 + 1) < 0 Then
             GoTo QueryErr
         End If
