@@ -24,7 +24,7 @@ Friend Class frmQuery
 
         ' The clipboard is cleared first, so only the query text is left on it.
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetText(Me.txtQuery.Text)
+        If Me.txtQuery.Text <> "" Then My.Computer.Clipboard.SetText(Me.txtQuery.Text)
         cmdexit.Focus()
 
     End Sub
@@ -489,7 +489,7 @@ Friend Class frmQuery
 
         RepFName = System.IO.Path.GetFileName(lblRPName.Text)
 
-        If Not FldPath.EndsWith("\") Then FldPath = FldPath & "\"
+        If FldPath <> "" AndAlso Not FldPath.EndsWith("\") Then FldPath = FldPath & "\"
 
         i = 1
 
@@ -502,7 +502,7 @@ Friend Class frmQuery
 
         End While
 
-        ' FldPath has just been given a trailing backslash, so the report path is the chosen
+        ' A non-empty FldPath has just been given a trailing backslash, so the report path is the chosen
         ' folder followed by the application's last folder name from the loop above.
         objConnect.RepPath = IIf(FldPath = "", My.Application.Info.DirectoryPath & "\Reports\~\", FldPath & Mid(RepPart, i))
 
