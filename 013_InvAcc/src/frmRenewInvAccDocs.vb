@@ -6,6 +6,8 @@ Imports JMPUB.SQLLib
 Public Class frmRenewInvAccDocs
 
     Private Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
+        Dim amaniCode As Long
+        Dim gatiCode As Long
         ' A negative DtoN result marks an unreadable date.
         If DtoN(BaseDate1.Text) < 0 Then
             MsgBox("تاریخ شروع صحیح نمی باشد")
@@ -16,10 +18,10 @@ Public Class frmRenewInvAccDocs
         ElseIf DtoN(BaseDate1.Text) > DtoN(BaseDate2.Text) Then
             MsgBox("تاریخ شروع بزرگتر می باشد")
             BaseDate1.Focus()
-        ElseIf Not IsNumeric(TxtAstAccCodeAmani.Text) Then
+        ElseIf Not Long.TryParse(TxtAstAccCodeAmani.Text, amaniCode) Then
             MsgBox("معین امانی به درستی مشخص نشده است")
             TxtAstAccCodeAmani.Focus()
-        ElseIf Not IsNumeric(TxtAstAccCodeGati.Text) Then
+        ElseIf Not Long.TryParse(TxtAstAccCodeGati.Text, gatiCode) Then
             MsgBox("معین قطعی به درستی مشخص نشده است")
             TxtAstAccCodeGati.Focus()
         Else
@@ -40,7 +42,7 @@ Public Class frmRenewInvAccDocs
             sqlst = sqlst & DtoN(BaseDate2.Text)
             ' The procedure takes the owned-stock account before the consignment account; swapping
             ' these two fields swaps the accounts every document is posted to.
-            sqlst = sqlst & "," & TxtAstAccCodeGati.Text & "," & TxtAstAccCodeAmani.Text
+            sqlst = sqlst & "," & gatiCode & "," & amaniCode
             ' A negative result means the run failed; the buttons are re-enabled and the
             ' completion message is skipped.
             If ExecuteX(sqlst, , , , , 1, Nothing) < 0 Then
