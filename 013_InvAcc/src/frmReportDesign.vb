@@ -281,7 +281,7 @@ Partial Friend Class frmReportDesign
                 End If
             End If
         Next
-        FieldStr = " reportId, reportName, fileName, path, viewName, viewAlias, condition, indivFlag, viewClass , Status , suppDetail , Description"
+        FieldStr = " reportId, reportName, fileName, path, viewName, viewAlias, condition, indivFlag, viewClass , Status , suppDetail"
         AftStr = Trim(ReportID.Text) & ",'" & sqlText(reportName.Text) & "'," & IIf(Trim(FileName.Text) = "", "null", "'" & sqlText(FileName.Text) & "' ") & ",'" & sqlText(Path.Text) & "','" & sqlText(viewName.Text) & "'," & IIf(Trim(viewAlias.Text) = "", "NULL", "'" & sqlText(viewAlias.Text) & "'") & "," & IIf(Trim(condition.Text) = "", "NULL", "'" & sqlText(condition.Text) & "'") & "," & cmbIndiv.SelectedIndex & " , " & viewClass.SelectedIndex + 1 & " , " & Str(Val(txtStatus.Text)) & " , " & chkSuppDetail.CheckState
         Dim specialViewForm As String
         If cmbSpecialForm.SelectedIndex <> 0 Then
@@ -299,6 +299,7 @@ Partial Friend Class frmReportDesign
             AftStr = AftStr & " , '" & specialViewForm & "'"
         End If
         t = SQLLib.SelectX("Select * from Z_Report where ReportId = " & Trim(ReportID.Text), trans)
+        FieldStr = FieldStr & " , Description"
         AftStr = AftStr & ", '" & sqlText(txtDesc.Text) & "' "
         If t.Rows.Count = 0 Then
             NewReport = True
@@ -326,6 +327,7 @@ Partial Friend Class frmReportDesign
             QStr = QStr & ", Status = " & Str(Val(txtStatus.Text))
             QStr = QStr & ", SuppDetail  = " & chkSuppDetail.CheckState
             QStr = QStr & " , Description = '" & sqlText(txtDesc.Text) & "'"
+            QStr = QStr & " , SpecialViewForm = " & CStr(IIf(cmbSpecialForm.SelectedIndex <> 0, "'" & specialViewForm & "'", "NULL"))
             QStr = QStr & " where ReportId = " & Trim(ReportID.Text)
 
             If SQLLib.ExecuteX(QStr, , , , True, , trans) < 0 Then
@@ -513,7 +515,14 @@ Partial Friend Class frmReportDesign
             replaceSingleQuote(clDefaultValue)
             trans = Pub1.MyCn.BeginTransaction
             Cursor = System.Windows.Forms.Cursors.WaitCursor
-            If save(trans) = True Then
+            Dim saved As Boolean
+            Try
+                saved = save(trans)
+            Catch ex As Exception
+                SQLLib.PushErr(ex.Message, 1)
+                saved = False
+            End Try
+            If saved = True Then
                 trans.Commit()
                 SetState(SOMode.mdSingleResult)
                 If NewReport = True Then
