@@ -237,7 +237,7 @@ Err_:
         On Error Resume Next
         crystalReport.ReportFileName = objConnect.RepPath & JRep.rsReport.Rows(0).Item("Path") & JRep.rsReport.Rows(0).Item("FileName")
         crystalReport.Formulas(10) = "UserName = '" & MyUserName & "'"
-        crystalReport.Formulas(10) = "_SuppDetail  = " & chkSuppDetail.CheckState
+        crystalReport.Formulas(9) = "_SuppDetail  = " & chkSuppDetail.CheckState
         crystalReport.Formulas(11) = "_reportID  = " & Me.ReportIDTemp
         If Me.reportTitle.Text <> "" Then crystalReport.ReportTitle = Me.reportTitle.Text
 
@@ -317,7 +317,6 @@ Err_:
                     Me.reportField.TextMatrix(dsRow, dsCol) = fvpCode
                     Me.reportField.Cell(CellPropertySettings.flexcpChecked, dsRow, 0, dsRow, 0) = CellCheckedSettings.flexChecked
                     JRep.makeRowCondition(dsRow, Me.reportField, Me.rsReportField, Me.txtRecordNumber, Me.reportTitle)
-                    Me.reportField.Cols = Me.reportField.Cols + 1
                 End If
             End If
         End If
@@ -919,7 +918,7 @@ Err_:
                     End If
                 Next i
 
-                strP = Microsoft.VisualBasic.Left(strP, Len(strP) - 1)
+                If strP <> "" Then strP = Microsoft.VisualBasic.Left(strP, Len(strP) - 1)
                 Qstr = Qstr & " " & strP
 
             Case 1
@@ -980,7 +979,7 @@ Err_:
                     End If
                 Next i
 
-                strP = Microsoft.VisualBasic.Left(strP, Len(strP) - 1)
+                If strP <> "" Then strP = Microsoft.VisualBasic.Left(strP, Len(strP) - 1)
                 Qstr = Qstr & " " & strP
 
             Case 1
@@ -1033,7 +1032,7 @@ Err_:
                     End If
                 Next i
 
-                strP = Microsoft.VisualBasic.Left(strP, Len(strP) - 1)
+                If strP <> "" Then strP = Microsoft.VisualBasic.Left(strP, Len(strP) - 1)
                 Qstr = Qstr & " " & strP
 
             Case 1
