@@ -146,7 +146,9 @@ ErrorHandler:
         theDialog.RestoreDirectory = True
         If theDialog.ShowDialog() = DialogResult.OK Then
             xfile = theDialog.FileName
+            Err.Clear()
             fgList.SaveExcel(xfile, C1.Win.C1FlexGrid.FileFlags.AsDisplayed)
+            If Err.Number <> 0 Then MsgBox(Err.Description)
         End If
         theDialog.Dispose()
     End Sub
