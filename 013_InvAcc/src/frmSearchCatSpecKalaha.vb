@@ -20,7 +20,7 @@ Friend Class frmSearchCatSpecKalaha
             .Filter = "CatCode = " & cboGoodCat.SelectedValue
             For i = 1 To fgCriteria.Cols - 1
                 ' A spec column shows only when its SpecDesc flag is set for this category.
-                If IsDBNull(.List(0)("SpecDesc" & i)) Or .List(0)("SpecDesc" & i) = False Then
+                If IsDBNull(.List(0)("SpecDesc" & i)) OrElse .List(0)("SpecDesc" & i) = False Then
                     fgCriteria.ColHidden(i) = True
                     ' Criteria column i maps to fgList column i + 3, since fgList columns 1 and 2
                     ' hold code and description. For example, Spec1 shows in fgList column 4.
