@@ -7,10 +7,10 @@ Friend Class frmSortGroup
     Private colock(5) As Boolean
 
     Private Sub cmdShow_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdShow.Click
-        JMPUB.Pub1.Send_ParentId = Val(Me.fgList.get_TextMatrix(Me.fgList.Row, 1))
-        If Me.fgList.Row = 0 Then
+        If Me.fgList.Row < 1 Then
             Exit Sub
         End If
+        JMPUB.Pub1.Send_ParentId = Val(Me.fgList.get_TextMatrix(Me.fgList.Row, 1))
         With New frmSortGroupChild
             .ShowDialog()
         End With
@@ -18,10 +18,10 @@ Friend Class frmSortGroup
     End Sub
 
     Private Sub cmdShowReport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdShowReport.Click
-        JMPUB.Pub1.Send_GroupId = Val(Me.fgList.get_TextMatrix(Me.fgList.Row, 1))
-        If Me.fgList.Row = 0 Then
+        If Me.fgList.Row < 1 Then
             Exit Sub
         End If
+        JMPUB.Pub1.Send_GroupId = Val(Me.fgList.get_TextMatrix(Me.fgList.Row, 1))
         With New frmSortGroupChild2
             .ShowDialog()
         End With
