@@ -202,7 +202,7 @@ Friend Class frmStandardFee
             ' A date that DtoN converts to 0 counts as missing.
             If DateConvert.DtoN(mskDate.Text) = 0 Then
                 Message.Msg(".تاريخ مواد را وارد كنيد", vbOKOnly)
-                txtMatFee.Focus()
+                mskDate.Focus()
                 Exit Sub
             End If
             TrE = MyCn.BeginTransaction
@@ -333,9 +333,9 @@ ErrHnd:
             wageValue = 0
             overValue = 0
         Else
-            wageValue = Z(0).Item("WageShare")
-            overValue = Z(0).Item("overShare")
-            matValue = Z(0).Item("matShare")
+            wageValue = Tools.NullCheck(Z(0).Item("WageShare"), 0)
+            overValue = Tools.NullCheck(Z(0).Item("overShare"), 0)
+            matValue = Tools.NullCheck(Z(0).Item("matShare"), 0)
         End If
         ' For example, with stored shares 10/20/30, entering 10/20/35 enables Save, and entering
         ' 10/20/30 again disables it.
