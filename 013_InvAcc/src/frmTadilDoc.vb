@@ -487,8 +487,8 @@ SubEnd:
         Dim Res, REcError As Integer
         Dim sqlstr As String
         ' The check trigger on GoodPriceTypeH is switched off once for the whole batch, because
-        ' Del and Save both update DocFlag there. It is switched back on only after the loop, so
-        ' any new early exit between here and there leaves it off.
+        ' Del and Save both update DocFlag there. It is switched back on after the loop, in a
+        ' Finally block, so an exception in the loop does not leave it off.
         sqlstr = " If EXISTS( SELECT name, is_disabled FROM sys.triggers WHERE name Like '%GoodPriceType_checkTadil%' AND is_disabled = 0  )" & vbCrLf & _
                  "            DISABLE  TRIGGER dbo.GoodPriceType_checkTadil ON dbo.GoodPriceTypeH; "
 
@@ -501,8 +501,9 @@ SubEnd:
 
             Exit Sub
         End If
-        Dim OwnTrans As SqlClient.SqlTransaction
+        Dim OwnTrans As SqlClient.SqlTransaction = Nothing
 
+        Try
         ' Row 0 is the fixed header row, so data rows start at 1. Rows with a blank PId or an
         ' unticked colSel are skipped.
         For Ir As Integer = 1 To fglist.Rows - 1
@@ -521,20 +522,22 @@ SubEnd:
             errSave = ""
             ' Each circular gets its own transaction. A failed row rolls back alone, and rows
             ' committed earlier stay posted.
+            Dim OldStatus As Object = fglist.Item(Ir, colStatus)
             OwnTrans = MyCn.BeginTransaction()
             ' colStatus holds DocFlag from the list query. An already posted circular has its old
             ' documents deleted first, then is posted again in the same transaction.
             If fglist.Item(Ir, colStatus) Then
 
                 errStr = Del(CInt(fglist.get_ValueMatrix(Ir, colPId)), OwnTrans).Trim
-                ' Status is cleared as soon as Del runs. It is set back to True only when the row
-                ' commits.
+                ' Status is cleared as soon as Del runs. It is set back to True when the row
+                ' commits, and restored when the row rolls back.
                 fglist.Item(Ir, colStatus) = False
             End If
 
             ' When Del fails, Save is not attempted for this row.
             If errStr <> "" Then
                 OwnTrans.Rollback()
+                fglist.Item(Ir, colStatus) = OldStatus
                 fglist.Item(Ir, colErrDesc) = errStr + " " + ErrorList(1).ERmsg + " " + ErrorList(0).ERmsg
 
                 ErrSaveCount = ErrSaveCount + 1
@@ -548,7 +551,7 @@ SubEnd:
                     fglist.Item(Ir, colErrDesc) = IIf(errStr = "", errSave, errStr + " - " + errSave) + " " + ErrorList(1).ERmsg + " " + ErrorList(0).ERmsg
                     ErrSaveCount = ErrSaveCount + 1
                     fglist.set_Cell(C1.Win.C1FlexGrid.Classic.CellPropertySettings.flexcpBackColor, Ir, colSel, Ir, fglist.Cols - 1, clrWarning)
-                    fglist.Item(Ir, colStatus) = False
+                    fglist.Item(Ir, colStatus) = OldStatus
                 End If
             End If
             ' Commit only when both Del and Save returned empty text. A row that was never posted
@@ -564,10 +567,15 @@ SubEnd:
             End If
 
         Next Ir
+        Catch
+            If OwnTrans IsNot Nothing AndAlso OwnTrans.Connection IsNot Nothing Then OwnTrans.Rollback()
+            Throw
+        Finally
         sqlstr = " If EXISTS( SELECT name, is_disabled FROM sys.triggers WHERE name Like '%GoodPriceType_checkTadil%' AND is_disabled = 1  )" & vbCrLf & _
                  "            ENABLE  TRIGGER dbo.GoodPriceType_checkTadil ON dbo.GoodPriceTypeH; "
         Res = SQLLib.ExecuteX(sqlstr, False, 0, False, True, REcError, Nothing)
-        If Res < -2 Then
+        End Try
+        If Res <= -2 Then
             e.Cancel = True
 
         End If
@@ -580,11 +588,14 @@ SubEnd:
     End Sub
 
     ''' <summary>
-    ''' An error leaves the panels as they are. A cancelled run or a finished run re-enables them.
+    ''' An error, a cancelled run or a finished run re-enables the panels.
     ''' </summary>
     Private Sub backgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         If Not (e.Error Is Nothing) Then
             MessageBox.Show(e.Error.Message)
+            Me.Cursor = Cursors.Default
+            SpltMain.Panel2.Enabled = True
+            SplitContainer1.Panel1.Enabled = True
 
         ElseIf e.Cancelled = True Then
 
