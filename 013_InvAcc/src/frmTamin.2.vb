@@ -90,6 +90,7 @@ Partial Public Class frmTamin
                         MGrid.DataSource = DT
                     Else
                         JMPUB.SQLLib.PushErr("CmdLoad:  Error Load sanfn102316! ", i)
+                        JMPUB.Message.Msg("اطلاعاتی برای نمایش یافت نشد", vbOKOnly)
                     End If
 
                 End If
@@ -100,6 +101,7 @@ Partial Public Class frmTamin
                     MGrid.DataSource = DT
                 Else
                     JMPUB.SQLLib.PushErr("CmdLoad:  Error Load sanfn102316! ", i)
+                    JMPUB.Message.Msg("اطلاعاتی برای نمایش یافت نشد", vbOKOnly)
                 End If
 
             End If
