@@ -74,8 +74,8 @@ Partial Public Class frmTamin
             ' ØªÙ‚Ø³ÛŒÙ… Ø¨Ù‡ Ø±Ø¯ÛŒÙâ€ŒÙ‡Ø§ (Ø¨Ø±Ø§ÛŒ Ú¯Ø³ØªØ±Ø´â€ŒÙ‡Ø§ÛŒ Windows Ùˆ Excel)
             Dim rows As String() = clipboardText.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
 
-            Dim TotalSaleAmount As Integer
-            Dim TotalJAmount As Integer
+            Dim TotalSaleAmount As Double
+            Dim TotalJAmount As Double
 
             For Each row As String In rows
                 Dim values As String() = row.Split(vbTab)
@@ -86,6 +86,10 @@ Partial Public Class frmTamin
                     ' Ø±Ø¯Ù ÛŒØ§ Ø³ØªÙˆÙ†â€ŒÙ‡Ø§ Ù†Ø§Ù‚Øµ Ù‡Ø³ØªÙ† â€" Ø±Ø¯ Ú©Ù†
                     Continue For
                 End If
+
+                Dim saleValue As Double = 0, jValue As Double = 0
+                If values.Length > 11 AndAlso GV.Columns.Count > 11 Then saleValue = CDbl(values(6))
+                If values.Length > 12 AndAlso GV.Columns.Count > 12 Then jValue = CDbl(values(8))
 
                 Dim newRow = GV.DataSource.AddNew()
 
@@ -102,9 +106,9 @@ Partial Public Class frmTamin
                 ' product code. For example, a sale of 100 with 30 already entered stores 70.
                 For col = 0 To Math.Min(values.Length - 1, GV.Columns.Count - 1)
                     If col = 11 Then
-                        GV.SetRowCellValue(GV.FocusedRowHandle, GV.Columns(col), CDbl(values(6)) - TotalSaleAmount)
+                        GV.SetRowCellValue(GV.FocusedRowHandle, GV.Columns(col), saleValue - TotalSaleAmount)
                     ElseIf col = 12 Then
-                        GV.SetRowCellValue(GV.FocusedRowHandle, GV.Columns(col), CDbl(values(8)) - TotalJAmount)
+                        GV.SetRowCellValue(GV.FocusedRowHandle, GV.Columns(col), jValue - TotalJAmount)
                     Else
                         GV.SetRowCellValue(GV.FocusedRowHandle, GV.Columns(col), values(col))
                     End If
