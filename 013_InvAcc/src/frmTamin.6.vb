@@ -34,7 +34,7 @@ Partial Public Class frmTamin
             GV.SetRowCellValue(e.RowHandle, "SalePrice", (GV.GetRowCellValue(e.RowHandle, "SaleAmount") * GV.GetRowCellValue(e.RowHandle, "BuyFee")))
             GV.SetRowCellValue(e.RowHandle, "JPrice", (GV.GetRowCellValue(e.RowHandle, "JAmount") * GV.GetRowCellValue(e.RowHandle, "BuyFee")))
         Else
-            GV.SetRowCellValue(e.RowHandle, "SalePrice", (GV.GetRowCellValue(e.RowHandle, "SaleAmount") * GV.GetRowCellValue(e.RowHandle, "BuyFee")))
+            GV.SetRowCellValue(e.RowHandle, "SalePrice", (GV.GetRowCellValue(e.RowHandle, "SaleAmount") * IIf(CmbFeeType.SelectedIndex = 0, GV.GetRowCellValue(e.RowHandle, "BuyFee"), GV.GetRowCellValue(e.RowHandle, "SaleFee"))))
             GV.SetRowCellValue(e.RowHandle, "JPrice", (GV.GetRowCellValue(e.RowHandle, "JAmount") * GV.GetRowCellValue(e.RowHandle, "BuyFee")))
         End If
         'ÊÎÝید'
