@@ -60,6 +60,7 @@ Friend Class frmUpdateDocument
     Sub LoadFilter()
         Dsc_Srch.fvpDesc = strFilter_
         Dim Ffrmfilter As New frmReportGenerator
+        AddHandler Ffrmfilter.Disposed, Sub() strFilter_ = Dsc_Srch.fvpDesc
         Ffrmfilter.outcall(306, True, " انتخاب محدوده اسناد حسابداري انبار ", Nothing, "", True, "", False)
 
     End Sub
@@ -132,6 +133,7 @@ ProcErr:
 
         Call DevTools.QueryErrors(False)
 
+        Me.flxDocumentList.Redraw = RedrawSettings.flexRDDirect
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -241,19 +243,19 @@ ProcErr:
                                 ' this row with a message. Rows filled before it keep the new code
                                 ' and their yellow mark.
                                 LrecRes = SQLLib.SelectX("Select AutoDocFlag from A_AstAccIdent " & _
-                                                          "Where AstAccCode = " & SqlText(Trim(.get_TextMatrix(CurrentRow, clAstAccCode))), Nothing, "", True, 0, 200, False, False, 3600)
+                                                          "Where AstAccCode = " & SqlText(Trim(.get_TextMatrix(.Row, clAstAccCode))), Nothing, "", True, 0, 200, False, False, 3600)
 
                                 If LrecRes.Rows.Count > 0 Then
                                     Dim b As Boolean
                                     b = LrecRes.Rows(0)("AutoDocFlag")
 
                                     If b = True Then
-                                        MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(.get_TextMatrix(CurrentRow, clAstAccCode)))
+                                        MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
                                         LrecRes.Dispose()
                                         Exit Sub
                                     End If
                                 Else
-                                    MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(.get_TextMatrix(CurrentRow, clAstAccCode)))
+                                    MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
                                     LrecRes.Dispose()
                                     Exit Sub
 
@@ -276,19 +278,19 @@ ProcErr:
 
 
                                 LrecRes = SQLLib.SelectX("Select AutoDocFlag from A_AstAccIdent " & _
-                                                          "Where AstAccCode = " & SqlText(Trim(.get_TextMatrix(CurrentRow, clAstAccCode))), Nothing, "", True, 0, 200, False, False, 3600)
+                                                          "Where AstAccCode = " & SqlText(Trim(.get_TextMatrix(.Row, clAstAccCode))), Nothing, "", True, 0, 200, False, False, 3600)
 
                                 If LrecRes.Rows.Count > 0 Then
                                     Dim b As Boolean
                                     b = LrecRes.Rows(0)("AutoDocFlag")
 
                                     If b = True Then
-                                        MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(.get_TextMatrix(CurrentRow, clAstAccCode)))
+                                        MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
                                         LrecRes.Dispose()
                                         Exit Sub
                                     End If
                                 Else
-                                    MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(.get_TextMatrix(CurrentRow, clAstAccCode)))
+                                    MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
                                     LrecRes.Dispose()
                                     Exit Sub
 
@@ -314,7 +316,7 @@ ProcErr:
 
     Private Sub flxDocumentList_AfterRowColChange(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.RangeEventArgs) Handles flxDocumentList.AfterRowColChange
 
-        If eventArgs.NewRange.r1 <= 1 Then
+        If eventArgs.NewRange.r1 < 1 Then
             Exit Sub
         End If
         With flxDocumentList
@@ -363,7 +365,7 @@ ProcErr:
 
             ' Ctrl+V writes tmpArticle into the current column of every selected row that
             ' IsUpdatable accepts, including .Row itself.
-            If ControlPress_ = True And eventArgs.KeyCode = Keys.V Then
+            If ControlPress_ = True And eventArgs.KeyCode = Keys.V AndAlso (.Col <> clAstAccCode OrElse IsAstCodeAllowed(tmpArticle)) Then
 
                 If .Row <= .RowSel Then
                     For CurrentRow = .Row To .RowSel
@@ -537,6 +539,24 @@ ProcErr:
         ' Wraps the value as an SQL string literal and doubles embedded quotes, so 12'A becomes
         ' '12''A'.
         SqlText = "'" & Replace(Value_, "'", "''") & "'"
+    End Function
+
+    Private Function IsAstCodeAllowed(ByVal Code_ As String) As Boolean
+        Dim LrecRes As DataTable
+        LrecRes = SQLLib.SelectX("Select AutoDocFlag from A_AstAccIdent " & _
+                                  "Where AstAccCode = " & SqlText(Trim(Code_)), Nothing, "", True, 0, 200, False, False, 3600)
+        If LrecRes.Rows.Count > 0 Then
+            Dim b As Boolean
+            b = LrecRes.Rows(0)("AutoDocFlag")
+            If b = True Then
+                MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(Code_))
+            Else
+                IsAstCodeAllowed = True
+            End If
+        Else
+            MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(Code_))
+        End If
+        LrecRes.Dispose()
     End Function
 
 
