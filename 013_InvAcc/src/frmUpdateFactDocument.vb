@@ -65,6 +65,7 @@ Friend Class frmUpdateFactDocument
 
         ' An empty filter loads the whole view with no condition.
         If Trim(strFilter_) = "" Then strFilter_ = "Select * from Ina_vuDocItemsBasedFact"
+        Me.strFilter_ = strFilter_
 
         With Me.flxDocumentListFact
             ' Keeps only the header row, so the old rows are gone before the new result is filled
@@ -109,6 +110,7 @@ ErrLoad:
             End If
         End If
 ExitProc:
+        Me.flxDocumentListFact.Redraw = 1
         Call DevTools.QueryErrors(False)
         Me.Cursor = Cursors.Default
     End Sub
@@ -206,7 +208,7 @@ ExitProc:
         End With
     End Sub
     Private Sub flxDocumentListFact_AfterRowColChange(ByVal sender As System.Object, ByVal eventArgs As C1.Win.C1FlexGrid.RangeEventArgs) Handles flxDocumentListFact.AfterRowColChange
-        If eventArgs.NewRange.r1 > 1 Then
+        If eventArgs.NewRange.r1 >= 1 Then
             With Me.flxDocumentListFact
                 ' Cleared first so columns without a lookup show an empty description.
                 Me.txtDesc.Text = ""
