@@ -110,6 +110,7 @@ Friend Class frmUpdateStandardFee
 		Me.Cursor = System.Windows.Forms.Cursors.Default
 
 		childFlag = False
+		clGoodCode = 1
 
 		With Me.fglist
 			.OutlineCol = clGoodCode
@@ -417,6 +418,7 @@ sqlerr:
 				' In mode 3, the inserts into #Good and the undo share one transaction, so the
 				' undo commits or rolls back as a whole.
 				trnsUndo = Pub1.MyCn.BeginTransaction
+				SQLLib.executeX("delete from #Good", , , , , , trnsUndo)
 
 				For i = 1 To Me.fglist.Rows - 1
 
