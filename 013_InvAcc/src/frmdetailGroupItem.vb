@@ -110,6 +110,14 @@ Partial Friend Class frmdetailGroupItem
             cmdOk.Enabled = False
             Exit Sub
         End If
+        'check for duplicate code
+        Row = New DataView(SQLLib.UseX("A_detailGroup", "groupCode=" & CStr(CLng(Trim(groupCode.Text))) & IIf(state = 3, " AND groupId<>" & Mid(currentNode.Name, 2), "")))
+        If Row.Count > 0 Then
+            S = "اين كد قبلا تعريف شده است.كد ديگري را انتخاب كنيد"
+            Message.Msg(S, Global.Microsoft.VisualBasic.MsgBoxStyle.OkOnly)
+            groupCode.Focus()
+            Exit Sub
+        End If
         ' OpenForms.Item returns Nothing when frmdetailGroup is not open, so the tree update below
         ' needs that form to be open.
         f = CType(Application.OpenForms.Item("frmdetailGroup"), frmdetailGroup)
