@@ -97,6 +97,7 @@ err:
 
 ShowErr:
         DevTools.QueryErrors(False)
+        flxDocumentList.Redraw = C1.Win.C1FlexGrid.Classic.RedrawSettings.flexRDDirect
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
     End Sub
@@ -172,7 +173,7 @@ ShowErr:
 				cmdAction(intI).Visible = True
 			Next intI
 			prgCalculate.Visible = False
-			MsgBox(" محاسبه انجام شد ")
+			If intRetVal < - 1 Then DevTools.QueryErrors(False) Else MsgBox(" محاسبه انجام شد ")
 		End With
 		
 		Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -190,6 +191,11 @@ err:
 ShowErr:
 		DevTools.QueryErrors(False)
 		rssp = Nothing
+		flxDocumentList.Enabled = True
+		prgCalculate.Visible = False
+		For intI = 0 To 3
+			cmdAction(intI).Visible = True
+		Next intI
 		Trx.Rollback()
 		
 		Me.Cursor = System.Windows.Forms.Cursors.Default
