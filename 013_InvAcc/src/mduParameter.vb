@@ -31,7 +31,7 @@ Module mduParameter
             DateIsCorrect = False
         End If
         Select Case Val(Left(Right(StrDate, 5), 2))
-            Case Is <= 6
+            Case (1) To (6)
                 If CShort(Right(StrDate, 2)) > 31 Then DateIsCorrect = False
             Case (7) To (11)
                 If CShort(Right(StrDate, 2)) > 30 Then DateIsCorrect = False
@@ -53,13 +53,13 @@ Module mduParameter
     End Sub
 
     ''' <summary>
-    ''' The hour checks compare text, not numbers, so the result depends on the exact length and
+    ''' The AM hour check compares text, not numbers, so the result depends on the exact length and
     ''' padding of strTime.
     ''' </summary>
     Public Function CorrectTime(ByRef strTime As String) As String
         If Right(strTime, 2) = "PM" Then
-            If Left(strTime, 5) > "9:59" Then
-                CorrectTime = CStr(CShort(Left(strTime, 2)) + 12) + Right(Left(strTime, 5), 4)
+            If Val(Left(strTime, 2)) > 9 Then
+                CorrectTime = CStr(CShort(Left(strTime, 2)) Mod 12 + 12) + Right(Left(strTime, 5), 3)
             Else
                 CorrectTime = CStr(CShort(Left(Trim(strTime), 1)) + 12) + Right(Left(strTime, 5), 3)
             End If
