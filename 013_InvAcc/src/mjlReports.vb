@@ -122,6 +122,10 @@ err_Renamed:
             Dim lngRetVal As Integer
 
             lngRetVal = SQLLib.ExecuteX(sql, False, 200, False, True, 0, Nothing)
+            If lngRetVal < 0 Then
+                System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+                Exit Sub
+            End If
             ' The tree is rebuilt from scratch by rerunning the form's Load handler.
             af.reportTree.Nodes.Clear()
             af.frmReports_Load(Nothing, New System.EventArgs())
