@@ -68,6 +68,7 @@ Module ConfigModule
         ' scheme is created.
         PartSch.PartitionFunction = "Func" & cname
         PartSch.FileGroups.Add(cname)
+        PartSch.FileGroups.Add(cname)
         PartSch.Create()
 
     End Sub
