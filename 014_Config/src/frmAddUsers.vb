@@ -181,6 +181,7 @@ LabelError:
             If fgList.Row = 0 Then Exit Sub
             If fgList.TextMatrix(fgList.Row, colUserName) <> Nothing Or fgList.TextMatrix(fgList.Row, 3) <> Nothing Then
 
+                fgList(fgList.Row, colFound) = True
                 fgList.RowHidden(fgList.Row) = True
 
                 fgList.Row = fgList.Row - 1
