@@ -29,11 +29,12 @@ Friend Class frmAstIdentDetailAllow
     End Sub
 
     Private Sub Check2_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check2.CheckStateChanged
-        ' The handler never reads Check2's state, so ticking or clearing it both end with free
-        ' merging on every column.
+        ' Ticking Check2 turns on free merging on every column; clearing it turns merging off.
         Me.vsfGoodList.MergeCells = MergeSettings.flexMergeNever
-        Me.vsfGoodList.MergeCells = MergeSettings.flexMergeFree
-        Me.vsfGoodList.MergeCol(-1) = True
+        If Check2.CheckState = System.Windows.Forms.CheckState.Checked Then
+            Me.vsfGoodList.MergeCells = MergeSettings.flexMergeFree
+            Me.vsfGoodList.MergeCol(-1) = True
+        End If
         Me.vsfGoodList.Refresh()
 
     End Sub
