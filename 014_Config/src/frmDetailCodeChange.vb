@@ -13,7 +13,7 @@ Friend Class frmDetailCodeChange
         Dim my_Cn As SqlClient.SqlTransaction = MyCn.BeginTransaction()
         Dim Res As Integer
         ' Single quotes are doubled so each code stays inside its SQL string literal.
-        Dim sSQL = "dbo.CodeChange '" & Trim(Replace(txtOldGoodCode.Text, "'", "''")) & "' , '" & Trim(Replace(txtNewGoodCode.Text, "'", "''") & "',1")
+        Dim sSQL = "dbo.CodeChange '" & Trim(Replace(txtOldGoodCode.Text, "'", "''")) & "' , '" & Trim(Replace(txtNewGoodCode.Text, "'", "''")) & "',1"
 
         Dim DB_Error As Boolean
         Res = SQLLib.ExecuteX(sSQL, False, 0, False, True, 0, my_Cn)
