@@ -63,11 +63,15 @@ Exit_Renamed:
     Private Sub frmDsalaryAcc1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         CFP(Me)
+        On Error GoTo Load_Err
         Dim DtL As DataTable = UseX("P_CostAstGroup", "", Nothing, "", 0, 200, False, 3600)
         group.DataSource = DtL
         group.SelectedValue = DtL.Rows(0).Item("AstGroupCode")
         ReportFGOLE("P_vwDSalaryAcc1", fgList, "astgroupcode=" & group.SelectedValue, False, True, False, -1, 1, Nothing, "")
         fgList.ColHidden(6) = True
+        Exit Sub
+Load_Err:
+        Message.Msg(Err.Description, MsgBoxStyle.OkOnly)
     End Sub
 
     Private Sub group_Leave1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles group.Leave
