@@ -93,6 +93,7 @@ UnrecoverableError:
         If Recoverable = True Then
             Recoverable = False
         End If
+        flxNotify.Redraw = 1
         JMPUB.SQLLib.PushErr("CmdSave: Can't Complete The Operations!", ErrNum)
         DevTools.QueryErrors(False)
         Me.Cursor = Cursors.Default
@@ -108,8 +109,8 @@ UnrecoverableError:
 
         ' This stays True until Commit, so the error handler rolls back only an uncommitted
         ' transaction.
-        flg = True
         Trn = JMPUB.Pub1.MyCn.BeginTransaction
+        flg = True
         With flxNotify
             For i = 1 To (.Rows - 1)
                 If flxNotify.get_TextMatrix(i, 6) = "NOEDIT" Then
