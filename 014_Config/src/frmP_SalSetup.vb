@@ -77,7 +77,7 @@ RollBack:
 			FN = "salDesc" & i
 			' Pay item i sits in grid column i + 2, so salDesc1 heads column 3 and saves to sal1;
 			' an empty description hides its column.
-			If TbDesc.Rows(0).Item(FN) <> "" Then
+			If TbDesc.Rows(0).Item(FN).ToString() <> "" Then
 				fgList.set_TextMatrix(0, i + 2, CStr(TbDesc.Rows(0).Item(FN)))
 			Else
 				fgList.set_ColHidden(i + 2, True)
