@@ -35,7 +35,7 @@ Public Class frmRenewRecpaysStatusDocs
             ' The device selection goes in as one quoted string literal. Single quotes are doubled
             ' so a quote in the selected values cannot end the literal early. Both dates are sent
             ' in their DtoN numeric form.
-            Cmd = "R_RenewStatusChangeDocs " & JMPUB.DateConvert.DtoN(BaseDate1.Text).ToString & "," & JMPUB.DateConvert.DtoN(BaseDate2.Text).ToString & " , " & "'" + CmbDeviceMulti.EditValue.ToString.Replace("'", "''") + "'"
+            Cmd = "R_RenewStatusChangeDocs " & JMPUB.DateConvert.DtoN(BaseDate1.Text).ToString & "," & JMPUB.DateConvert.DtoN(BaseDate2.Text).ToString & " , " & "'" + Convert.ToString(CmbDeviceMulti.EditValue).Replace("'", "''") + "'"
             RetCode = JMPUB.SQLLib.ExecuteXWithMsg(Cmd, True, 0, False, True, ErrLevel + 1, Nothing, ErrBuf)
             ' A return of -1 is not a failure here. Only values below -1, or any text left in
             ' ErrBuf, send control to the error path.
@@ -44,6 +44,8 @@ Public Class frmRenewRecpaysStatusDocs
                 JMPUB.SQLLib.PushErr(ErrBuf, ErrLevel)
                 GoTo L5
             End If
+        Else
+            Exit Sub
         End If
 
         Me.Cursor = Cursors.Default
