@@ -70,7 +70,7 @@ Partial Class frmSystems
         Me.Adodc1.MoveNextItem = Me.BindingNavigatorMoveNextItem
         Me.Adodc1.MovePreviousItem = Me.BindingNavigatorMovePreviousItem
         Me.Adodc1.Name = "Adodc1"
-        Me.Adodc1.PositionItem = Me.BindingNavigatorSeparator
+        Me.Adodc1.PositionItem = Me.BindingNavigatorPositionItem
         Me.Adodc1.Size = New System.Drawing.Size(285, 29)
         Me.Adodc1.TabIndex = 1
         Me.Adodc1.Text = "BindingNavigator1"
