@@ -136,7 +136,7 @@ Partial Class frmTypeGroups
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.CancelButton = Me._cmdAction_1
+        Me.CancelButton = Me._cmdAction_0
         Me.ClientSize = New System.Drawing.Size(484, 215)
         Me.Controls.Add(Me.flxAssetPlace)
         Me.Controls.Add(Me._cmdAction_0)
