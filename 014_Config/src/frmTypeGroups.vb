@@ -38,18 +38,20 @@ Friend Class frmTypeGroups
 
     End Sub
 
-    Private Sub flxAssetPlace_KeyPressEdit(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs)
+    Private Sub flxAssetPlace_KeyPressEdit(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles flxAssetPlace.KeyPressEdit
 
+        Dim KeyAscii As Integer = AscW(eventArgs.KeyChar)
         With flxAssetPlace
             Select Case (eventArgs.Col)
                 Case clPlaceCode
                     ' The code column accepts digits only, which keeps the later CLng conversions
                     ' in range of valid input.
-                    PrgKeyPress(AscW(eventArgs.KeyChar), mduRS.KeyMode.NumbersOly)
+                    PrgKeyPress(KeyAscii, mduRS.KeyMode.NumbersOly)
                 Case clPlaecName
-                    PrgKeyPress(AscW(eventArgs.KeyChar))
+                    PrgKeyPress(KeyAscii)
             End Select
         End With
+        If KeyAscii = 0 Then eventArgs.Handled = True Else eventArgs.KeyChar = ChrW(KeyAscii)
     End Sub
 
     Private Sub frmTypeGroups_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
