@@ -335,6 +335,12 @@ L1:
 				' RowColChange.
 				.Row = 1
 				CheckBoxStatus(.Row)
+				CheckForAll(colIsRead_)
+				CheckForAll(colIsWrite_)
+				CheckForAll(colIsMod_)
+				CheckForAll(colIsDel_)
+				CheckForAll(colIsReadAll_)
+				CheckForAll(colIsWriteAll_)
 			End With
 		End If
 		Adors.Dispose()
