@@ -64,6 +64,9 @@ Friend Class frmUserType
 n1:
         Next i
         Trans.Commit()
+        For i = 1 To fgList.Rows - 1
+            If fgList.TextMatrix(i, 1) <> "" And Not fgList.RowHidden(i) Then fgList.TextMatrix(i, 3) = 1
+        Next
         JMPUB.Message.Msg("ثبت شد", MsgBoxStyle.OkOnly)
         ' Keeps one blank row at the bottom for new entries. New rows get 0 in the hidden fromdb
         ' column.
