@@ -97,8 +97,8 @@ Friend Class frmUserTypeBaseModAllow
         Me.Cursor = Cursors.WaitCursor
         With flxList
             'Create the transaction and enlist the command in it.
-            InsOk = True
             tbstruct = MyCn.BeginTransaction()
+            InsOk = True
             For RowN = 1 To .Rows - 1
 
                 'Call submits to insert or update here
