@@ -37,8 +37,8 @@ Friend Class frmUserTypeBaseTypeAllow
 
         Cursor = Cursors.WaitCursor
         With flxList
-            IsTrans = True
             MyTrans = MyCn.BeginTransaction()
+            IsTrans = True
 
             For i = 1 To .Rows - 1
                 If Trim(.get_TextMatrix(i, 0)) <> "" Then
@@ -59,6 +59,9 @@ Friend Class frmUserTypeBaseTypeAllow
         Cursor = Cursors.Default
         MyTrans.Commit()
         IsTrans = False
+        For i = 1 To flxList.Rows - 1
+            If Trim(flxList.get_TextMatrix(i, 0)) = "" Then flxList.set_TextMatrix(i, 0, "1")
+        Next i
         MsgBox("ثبت با موفقيت انجام شد")
         Exit Sub
 ErrorHandler:
