@@ -108,8 +108,8 @@ Friend Class frmUserTypeDetailClassAllow
 		
 		With flxList
 			
-			inTrans = True
 			tr = JMPUB.Pub1.MyCn.BeginTransaction()
+			inTrans = True
 			
 			For i = 1 To .Rows - 1
 				' A row whose system, group or class code is not numeric stops the whole save and
