@@ -53,9 +53,9 @@ Friend Class frmUserTypeFactTypeAllow
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
 		Dim ErrLevel As Short = 1
 		With flxList
+            tr = MyCn.BeginTransaction()
             ' needTrans tells the error path that a transaction is open and must be rolled back.
             needTrans = True
-            tr = MyCn.BeginTransaction()
             ' Every row is written, changed or not, inside the one transaction.
             For i = 1 To .Rows - 1
                 If Trim(.get_TextMatrix(i, clRecordExists)) = "" Then
