@@ -107,6 +107,9 @@ Friend Class frmUserTypeRecDlvTypeAllow
 
         ' Commit only after every row succeeded; any failure rolls back all rows.
         SqlTrans.Commit() : IsTransStarted = False
+        For Counter = 1 To flxList.Rows - 1
+            If Trim(flxList.TextMatrix(Counter, clRecordExists)) = vbNullString Then flxList.TextMatrix(Counter, clRecordExists) = "1"
+        Next Counter
         MsgBox("ثبت با موفقيت انجام شد")
         Exit Sub
 
