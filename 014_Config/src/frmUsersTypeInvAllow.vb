@@ -92,6 +92,7 @@ Friend Class frmUsersTypeInvAllow
         Dim rs As System.Data.DataTable
         Dim r As Short
         Dim s As String
+        Dim failed As Boolean = False
         rs = SQLLib.UseX(Sel, EDt)
 		If rs.Rows.Count = 0 Then
 			Exit Sub
@@ -102,11 +103,14 @@ Friend Class frmUsersTypeInvAllow
             s = s & " WHERE  InvCode = " & Trim(vsfGoodList.TextMatrix(r, clInvCode)) & " AND UserTypeCode = " & vsfGoodList.TextMatrix(r, clUserTypeCode) & " AND sysCode = " & vsfGoodList.TextMatrix(r, clSysCode)
             If SQLLib.ExecuteX(s) < 0 Then
                 MsgBox("ثبت نشد")
+                failed = True
             End If
         Next
 
-        Msg("ثبت شد")
-        changed = False
+        If Not failed Then
+            Msg("ثبت شد")
+            changed = False
+        End If
 		
 	End Sub
 	
