@@ -67,7 +67,7 @@ Public Class AutoCompleteTextbox
 
     Private ReadOnly Property ParentForm() As Form
         Get
-            Return Me.Parent.FindForm()
+            Return Me.FindForm()
         End Get
     End Property
 
@@ -195,7 +195,7 @@ Public Class AutoCompleteTextbox
 
         Next
 
-        If Me.listBox.Visible Then
+        If Me.ParentForm IsNot Nothing Then
             UpdateListBoxItems()
         End If
     End Sub
