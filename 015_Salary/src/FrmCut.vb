@@ -236,7 +236,7 @@ Friend Class FrmCut
 			msg = "سال صحيح را مشخص كنيد"
 			Style = MsgBoxStyle.OkOnly
 			Message.Msg(msg, Style)
-			Moonth.Focus()
+			txtYear.Focus()
 			Exit Sub
 		End If
 		If Moonth.SelectedIndex < 0 Or Moonth.SelectedIndex > 11 Then
