@@ -25,7 +25,7 @@ Partial Friend Class FrmPersonelId
         m_new_Click(m_new, New System.EventArgs)
         Pcode.Text = adcPcodeSource.Current("Pcode")
         ' Str puts a leading space before non-negative numbers, so this spacing adds to that.
-        adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position) & "   Of  " & Str(adcPcodeSource.Count)
+        adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position + 1) & "   Of  " & Str(adcPcodeSource.Count)
         ' Loads the employee the same way a user does, by simulating Enter in the code box.
         Pcode_KeyDown(Pcode, New System.Windows.Forms.KeyEventArgs(Keys.Enter))
     End Sub
