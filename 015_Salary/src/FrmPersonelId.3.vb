@@ -55,7 +55,7 @@ Partial Friend Class FrmPersonelId
             Case 4
                 'فرزندان
                 If PcodeValidFlag And LoadTabFlag(1) = False Then
-                    ReportFGOLE("P_PerDepend", fgDepend, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
+                    If ReportFGOLE("P_PerDepend", fgDepend, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "") = False Then Exit Sub
                     ' Column 6 is edited with a fixed pipe-separated list rather than a lookup
                     ' table.
                     fgDepend.ColComboList(6) = "همسر|فرزند|پدر|مادر|ساير"
@@ -77,6 +77,7 @@ Partial Friend Class FrmPersonelId
                     ReportFGOLE("P_PerAward", fgAward, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
 
                     fgDepend.ColEditMask(5) = "##/##/####"
+                    fgAward.ColEditMask(3) = "##/##/####"
                     fgAward.ColComboList(2) = "تنبيه|تشويق"
                     fgAward.Rows += 1
                 End If
