@@ -53,6 +53,7 @@ Private Sub ShowPicture()
         fs.Close()
         Exit Sub
 ErrHand:
+        If fs IsNot Nothing Then fs.Close()
         MsgBox(Err.Description)
 
     End Sub
@@ -75,10 +76,10 @@ Private Sub m_del_Click(ByVal eventSender As System.Object, ByVal eventArgs As S
     End If
     ' The lookup and all the deletes share this transaction, so they commit or fail together.
     trbase = Pub1.MyCn.BeginTransaction
+    On Error GoTo ErrorH
     ' As in ShowPicture, only the parsed Long reaches the condition.
     Pub1.cond = " Pcode = " & pcodeNum
     pid = SQLLib.UseX("P_Personel", Pub1.cond, trbase, "", 0, 200, False, 3600)
-    On Error GoTo ErrorH
 
     ' When no P_Personel row exists, the detail deletes below still run and commit. Detail rows
     ' for that code are removed even without a master row.
@@ -110,12 +111,14 @@ Private Sub m_del_Click(ByVal eventSender As System.Object, ByVal eventArgs As S
     adcPcodeSource.MoveFirst()
     Exit Sub
 ErrorH:
-    ' This is the only error number handled, and the only path that rolls back. Its message tells
-    ' the user the personnel code is still used in other sections.
+    ' This is the only error number with its own message, and any error rolls back a transaction
+    ' still open. Its message tells the user the personnel code is still used in other sections.
     If Err.Number = -2147217873 Then
         Message.Msg(".به علت استفاده از كد پرسنلي در ساير بخشها،امكان حذف ركورد وجود ندارد", MsgBoxStyle.OkOnly)
-        trbase.Rollback()
+    Else
+        MsgBox(Err.Description)
     End If
+    If trbase.Connection IsNot Nothing Then trbase.Rollback()
 End Sub
 
 
