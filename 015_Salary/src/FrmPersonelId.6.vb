@@ -23,7 +23,7 @@ Partial Friend Class FrmPersonelId
         ElseIf Len(Fname.Text) = 0 Then
             Fname.Focus() : Exit Sub
 
-        ElseIf IsDBNull(TaxType.SelectedIndex) Then
+        ElseIf TaxType.SelectedIndex = -1 Then
             Dim bd As String = ". نوع ماليات را مشخص كنيد"
             Msg(bd, MsgBoxStyle.OkOnly)
             TaxType.Focus() : Exit Sub
@@ -84,6 +84,7 @@ Partial Friend Class FrmPersonelId
 
         Err.Clear()
         Dim Tr As SqlTransaction = MyCn.BeginTransaction
+        Try
 
         cond = " Pcode = " & Val(Pcode.Text)
 
@@ -360,6 +361,9 @@ Partial Friend Class FrmPersonelId
             Tr.Rollback()
             MsgBox("عمليات ثبت انجام نشد.")
         End If
+        Finally
+            Tr.Dispose()
+        End Try
         FillCombos()
         SetState(4)
     End Sub
