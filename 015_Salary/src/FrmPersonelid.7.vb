@@ -234,9 +234,9 @@ errHandl:
                 PcodeMove = False
                 adcPcodeSource.MoveFirst()
                 adcPcodeSource.Position = (adcPcodeSource.Find("Pcode", Trim(Pcode.Text)))
-                ' The "position Of count" label is rewritten only when Find places the source
-                ' above position 0.
-                If adcPcodeSource.Position > 0 Then adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position) & "   Of  " & Str(adcPcodeSource.Count)
+                ' The "position Of count" label is rewritten with the one-based record number
+                ' whenever the source has a valid position.
+                If adcPcodeSource.Position >= 0 Then adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position + 1) & "   Of  " & Str(adcPcodeSource.Count)
                 PcodeMove = True
             End If
         ElseIf KeyCode = System.Windows.Forms.Keys.F2 Then
@@ -266,7 +266,7 @@ errHandl:
 
         With Me.CommonDialog1Open
             .Filter = "Pictures(*.JPG)|*.JPG"
-            .ShowDialog()
+            If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             FileName = .FileName
         End With
 
