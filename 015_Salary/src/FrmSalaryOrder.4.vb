@@ -266,7 +266,7 @@ Partial Friend Class frmSalaryOrder
     ''' Empty text counts as valid because the save writes empty fields as 0 or NULL.
     ''' </summary>
     Private Function IsNumberField(ByVal Box As System.Windows.Forms.Control) As Boolean
-        If Len(Trim(Box.Text)) = 0 OrElse IsNumeric(Box.Text) Then Return True
+        If Len(Trim(Box.Text)) = 0 OrElse (IsNumeric(Box.Text) AndAlso InStr(Box.Text, ",") = 0) Then Return True
         Box.Focus()
         Return False
     End Function
@@ -276,7 +276,7 @@ Partial Friend Class frmSalaryOrder
     ''' adds group separators: 1234567 shows as "1,234,567".
     ''' </summary>
     Sub CalcTot()
-        Tot.Text = VB6.Format(Str(Val(Sal1.Text) + Val(Sal4.Text) + Val(Sal5.Text) + Val(Sal6.Text) + Val(Sal12.Text) + Val(Sal9.Text) + Val(Sal10.Text) + Val(Sal11.Text) + Val(Sal7.Text) + Val(Sal8.Text) + Val(Sal2.Text) + Val(Sal3.Text)), "#,###,###")
+        Tot.Text = VB6.Format(Str(Val(Sal1.Text) + Val(Sal4.Text) + Val(Sal5.Text) + Val(Sal6.Text) + Val(Sal12.Text) + Val(Sal9.Text) + Val(Sal10.Text) + Val(Sal11.Text) + Val(Sal7.Text) + Val(Sal8.Text) + Val(Sal2.Text) + Val(Sal3.Text)), "#,###,##0")
     End Sub
     ''' <summary>
     ''' Recomputes Tot as the save button gets focus, so the zero-total check sees current figures.
