@@ -28,7 +28,8 @@ Friend Class Frmvalue
         ' pid holds every personnel row after Load, and only the looked-up row after pcode_valid.
         If pid.Rows.Count = 0 Then Exit Sub
         If Not IsNumeric(Pcode.Text) Then Exit Sub
-		' A field loaded from a null column holds " ", which IsNumeric rejects, so the save stops
+        If CDbl(pid.Rows(0).Item("Pcode")) <> CDbl(Pcode.Text) Then Exit Sub
+		' A field left blank fails IsNumeric, so the save stops
 		' until it is filled in.
 		If Not IsNumeric(txtnowrnd.Text) Then
 			msg = "! بايستي مقدار صحيح  باشد"
@@ -237,9 +238,9 @@ Friend Class Frmvalue
             TxtLastVac.Text = VB6.Format(pid.Rows(0).Item("LastVac"), "####.##")
         End If
 
-        txtumonth.Text = IIf(IsDBNull(pid.Rows(0).Item("Umonth")), " ", pid.Rows(0).Item("Umonth"))
-        txtutaxincom.Text = IIf(IsDBNull(pid.Rows(0).Item("UTaxIncome")), " ", pid.Rows(0).Item("UTaxIncome"))
-        txtutax.Text = IIf(IsDBNull(pid.Rows(0).Item("UTax")), " ", pid.Rows(0).Item("UTax"))
+        txtumonth.Text = IIf(IsDBNull(pid.Rows(0).Item("Umonth")), 0, pid.Rows(0).Item("Umonth"))
+        txtutaxincom.Text = IIf(IsDBNull(pid.Rows(0).Item("UTaxIncome")), 0, pid.Rows(0).Item("UTaxIncome"))
+        txtutax.Text = IIf(IsDBNull(pid.Rows(0).Item("UTax")), 0, pid.Rows(0).Item("UTax"))
 		txtuwork.Text = Math.Round(pid.Rows(0).Item("UWork"), 2)
         txtudisease.Text = Math.Round(pid.Rows(0).Item("UDisease"), 2)
         txtTotalWork.Text = Math.Round(pid.Rows(0).Item("TotalWork"), 2)
