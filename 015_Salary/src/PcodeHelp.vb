@@ -65,12 +65,12 @@ Friend Class PcodeHelp
             Case Keys.Back 'backspace
                 If Len(Trim(PName.Text)) > 0 Then
                     ' Backspace drops the last character, so "abc" becomes "ab".
-                    Pname.text = Microsoft.VisualBasic.Left(Pname.Text, Len(Trim(PName.Text)) - 1)
+                    Pname.text = Microsoft.VisualBasic.Left(Pname.Text, Len(PName.Text) - 1)
                 End If
             Case Keys.Delete
                 If Len(Trim(PName.Text)) > 0 Then
                     ' Delete drops the first character, so "abc" becomes "bc".
-                    Pname.Text = Microsoft.VisualBasic.Right(Pname.Text, Len(Trim(PName.Text)) - 1)
+                    Pname.Text = Microsoft.VisualBasic.Right(Pname.Text, Len(PName.Text) - 1)
                 End If
         End Select
     End Sub
