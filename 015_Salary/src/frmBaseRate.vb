@@ -95,9 +95,9 @@ Friend Class frmBaseRate
 			'_____________________________________
 			'ADD
 			If fgList.TextMatrix(iRow, ClFlag) = "EDIT" Or fgList.TextMatrix(iRow, ClFlag) = "ADD" Then
-				' Only rtbPrice and BasePrc turn into NULL when blank. DaySalary and Group are
+				' rtbPrice, BasePrc and DaySalary turn into NULL when blank. Group is
 				' inserted as typed.
-				sSQL = "INSERT P_BaseRate(" & " rtbPrice" & ",BasePrc" & ",DaySalary" & ",[Group]" & ") Values(" & IIf(fgList.TextMatrix(iRow, ClrtbPrice) = "", "NULL", SqlNumber(fgList.TextMatrix(iRow, ClrtbPrice))) & ", " & IIf(fgList.TextMatrix(iRow, ClBasePrc) = "", "NULL", SqlNumber(fgList.TextMatrix(iRow, ClBasePrc))) & " ," & SqlNumber(fgList.TextMatrix(iRow, ClDaySalary)) & " ," & SqlNumber(fgList.TextMatrix(iRow, ClGroup)) & ")"
+				sSQL = "INSERT P_BaseRate(" & " rtbPrice" & ",BasePrc" & ",DaySalary" & ",[Group]" & ") Values(" & IIf(fgList.TextMatrix(iRow, ClrtbPrice) = "", "NULL", SqlNumber(fgList.TextMatrix(iRow, ClrtbPrice))) & ", " & IIf(fgList.TextMatrix(iRow, ClBasePrc) = "", "NULL", SqlNumber(fgList.TextMatrix(iRow, ClBasePrc))) & " ," & IIf(fgList.TextMatrix(iRow, ClDaySalary) = "", "NULL", SqlNumber(fgList.TextMatrix(iRow, ClDaySalary))) & " ," & SqlNumber(fgList.TextMatrix(iRow, ClGroup)) & ")"
 				ExecuteX(sSQL, False, 200, False, True, 0, Tr)
 				GoTo Next_iRow
 			End If
@@ -157,6 +157,7 @@ Save_Form_Err:
 			fgList.Rows = fgList.Rows + 1
 			fgList.TopRow = fgList.Rows - 1
 			fgList.Row = fgList.Rows - 1
+			fgList.TextMatrix(fgList.Row, ClFlag) = "ADD"
 		End If
 	End Sub
 	
