@@ -84,8 +84,8 @@ Friend Class frmBases
                 ExecuteX(mSQLLine, False, 200, False, True, 0, Tran)
             ElseIf fgList.TextMatrix(I, clFlag) = "EDIT" And fgList.TextMatrix(I, clidBase) <> "" Then
                 mSQLLine = "UPDATE p_Base SET " & _
-                            " BaseDesc='" & SqlText(fgList.TextMatrix(I, clBaseDesc)) & "' , MinVal='" & SqlText(fgList.TextMatrix(I, clMinVal)) & "'  " & _
-                            ", MaxVal='" & SqlText(fgList.TextMatrix(I, clMaxVal)) & "' " & _
+                            " BaseDesc='" & SqlText(fgList.TextMatrix(I, clBaseDesc)) & "' , MinVal=" & IIf(fgList.TextMatrix(I, clMinVal) = "", "NULL", "'" & SqlText(fgList.TextMatrix(I, clMinVal)) & "'") & "  " & _
+                            ", MaxVal=" & IIf(fgList.TextMatrix(I, clMaxVal) = "", "NULL", "'" & SqlText(fgList.TextMatrix(I, clMaxVal)) & "'") & " " & _
                             " WHERE idBase=" & SqlNumber(fgList.TextMatrix(I, clidBase))
                 ExecuteX(mSQLLine, False, 200, False, True, 0, Tran)
             ElseIf (fgList.TextMatrix(I, clFlag) = "EDIT" Or fgList.TextMatrix(I, clFlag) = "ADD") And fgList.TextMatrix(I, clidBase) = "" Then
@@ -142,7 +142,11 @@ Next_I:
 
     Private Sub fgList_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles fgList.KeyPressEdit
         ' Restricts BaseCode input to digits.
-        If e.Col = clBaseCode Then PrgKeyPress(AscW(e.KeyChar), KeyMode.Digits)
+        If e.Col = clBaseCode Then
+            Dim KeyAscii As Integer = AscW(e.KeyChar)
+            PrgKeyPress(KeyAscii, KeyMode.Digits)
+            If KeyAscii = 0 Then e.Handled = True
+        End If
     End Sub
 
     Private Sub frmBases_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
