@@ -130,6 +130,7 @@ Friend Class frmBranchInfo
     End Sub
     Sub DetailAccCode_Valid()
         Dim mStr As String 'Temporary error message holder
+        Dim DtrDetail As DataTable
         Dim frm As frmBranches
         ' A detail account applies only when the box is checked; otherwise the code is forced to 0
         ' and locked.
@@ -164,14 +165,15 @@ Friend Class frmBranchInfo
         If frm.dtcDetailAccIdentSource.Count <> 0 Then
             frm.dtcDetailAccIdentSource.MoveFirst()
         End If
-        ' Position 0 of the frmBranches detail-account source is reported as an invalid code.
-        If frm.dtcDetailAccIdentSource.Position = 0 Then
+        ' A code that is not found in A_detailaccident is reported as invalid.
+        DtrDetail = UseX("A_detailaccident", "detailacccode=" & DetailAccCode.Text, Nothing, "", 0, 200, False, 3600)
+        If DtrDetail.Rows.Count = 0 Then
             mStr = "شماره حساب تفصيل معتبر وارد كنيد"
             Msg(mStr, MsgBoxStyle.OkOnly)
             DetailAccDesc.Text = ""
             DetailAccCode.Focus()
         Else
-
+            DetailAccDesc.Text = NullCheck(DtrDetail.Rows(0)("detailaccdesc"), "")
         End If
 
     End Sub
@@ -296,6 +298,13 @@ Friend Class frmBranchInfo
             BranchCode.Focus()
             Exit Sub
         End If
+        If TaxType.SelectedIndex < 0 Then
+            Dim mStr As String
+            mStr = "نوع شعبه را انتخاب كنيد"
+            Msg(mStr, MsgBoxStyle.OkOnly)
+            TaxType.Focus()
+            Exit Sub
+        End If
         AstAccCode_Valid()
 
         ' AstAccCode_Valid leaves this box empty when the code is missing, not numeric, or not
@@ -325,7 +334,7 @@ Friend Class frmBranchInfo
                 ' O'Neil becomes O''Neil.
                 mQry = mQry & "'" & Replace(BranchDesc.Text, "'", "''") & "'"
                 mQry = mQry & ", astacccode =" & AstAcccode.Text
-                ' When no item is selected, SelectedIndex is -1 and that number is written.
+                ' An item is always selected here, so SelectedIndex is 0 or more.
                 mQry = mQry & ", taxtype =" & TaxType.SelectedIndex
                 '82.10.10تغيير به اين علت بوده كه هر گاه اكسس را راه اندازي مي كردي فيلد دي تي ال حتما اپديت ميشد ودر كل 
                 mQry = mQry & ", DetailAccCode =" & DetailAccCode.Text
@@ -470,10 +479,12 @@ Friend Class frmBranchInfo
                 WorkDesc.Text = TWorkDesc
                 TxtWorkAdr.Text = TWorkAdr
                 rs = UseX("A_AstAccIdent", "AstAcccode=" & AstAcccode.Text, Nothing, "", 0, 200, False, 3600)
-                AstAccDesc.Text = NullCheck(rs.Rows(0)("astaccdesc"), "")
-                ' A true acccondition means the account has no detail level, so the box is
-                ' unchecked and the detail code is fixed at 0.
-                AccCondition.CheckState = IIf(rs.Rows(0)("acccondition"), System.Windows.Forms.CheckState.Unchecked, System.Windows.Forms.CheckState.Checked)
+                If rs.Rows.Count > 0 Then
+                    AstAccDesc.Text = NullCheck(rs.Rows(0)("astaccdesc"), "")
+                    ' A true acccondition means the account has no detail level, so the box is
+                    ' unchecked and the detail code is fixed at 0.
+                    AccCondition.CheckState = IIf(rs.Rows(0)("acccondition"), System.Windows.Forms.CheckState.Unchecked, System.Windows.Forms.CheckState.Checked)
+                End If
                 If AccCondition.CheckState = System.Windows.Forms.CheckState.Checked Then
                     DetailAccCode.Text = Tdetailacccode
                     cond = " DetailAccCode = " & DetailAccCode.Text
