@@ -39,9 +39,9 @@ Friend Class frmBranchInfoIns
                 frmBRnhSrc = System.Windows.Forms.Application.OpenForms("frmBranches")
                 If (frmBRnhSrc.DtcBranchSource.Count <> 0) Then frmBRnhSrc.DtcBranchSource.MoveFirst()
                 frmBRnhSrc.DtcBranchSource.Position = frmBRnhSrc.DtcBranchSource.Find("BranchCode", BranchCode.Text)
-                ' Position 0 is taken to mean no matching branch, so the form goes into insert
+                ' Find returns -1 when there is no matching branch, so the form goes into insert
                 ' mode.
-                If frmBRnhSrc.DtcBranchSource.Position = 0 Then
+                If frmBRnhSrc.DtcBranchSource.Find("BranchCode", BranchCode.Text) < 0 Then
                     InsurType.SelectedValue = CStr(0)
                     BranchCode.Enabled = False
                     state = 2
@@ -52,11 +52,17 @@ Friend Class frmBranchInfoIns
                     myDTable3 = UseX("A_astaccident", _
                                      "astacccode=" & AstAccCode.Text, Nothing, "", 0, 200, False, 3600)
 
-                    AstAccDesc.Text = myDTable3.Rows(0).Item("AstAccdesc")
-                    AccCondition.Visible = True
-                    ' The flag is inverted. An acccondition of 1 leaves the box unchecked, meaning
-                    ' no detail account. Any other value checks it.
-                    AccCondition.CheckState = IIf(myDTable3.Rows(0).Item("acccondition") = 1, 0, 1)
+                    If myDTable3.Rows.Count > 0 Then
+                        AstAccDesc.Text = myDTable3.Rows(0).Item("AstAccdesc")
+                        AccCondition.Visible = True
+                        ' The flag is inverted. An acccondition of 1 leaves the box unchecked, meaning
+                        ' no detail account. Any other value checks it.
+                        AccCondition.CheckState = IIf(myDTable3.Rows(0).Item("acccondition") = 1, 0, 1)
+                    Else
+                        AccCondition.Visible = False
+                        AccCondition.CheckState = System.Windows.Forms.CheckState.Unchecked
+                        AstAccDesc.Text = ""
+                    End If
                     If AccCondition.CheckState = CheckState.Unchecked Then
                         DetailAccCode.Text = 0
                         DetailAccCode.ReadOnly = True
@@ -172,7 +178,7 @@ Friend Class frmBranchInfoIns
                     cond = " DetailAccCode = " & DetailAccCode.Text
                     If FrmBranchSrc.dtcDetailAccIdentSource.Count <> 0 Then FrmBranchSrc.dtcDetailAccIdentSource.MoveFirst()
                     FrmBranchSrc.dtcDetailAccIdentSource.Position = FrmBranchSrc.dtcDetailAccIdentSource.Find("DetailAccCode", DetailAccCode.Text)
-                    If FrmBranchSrc.dtcDetailAccIdentSource.Position > 0 Then
+                    If FrmBranchSrc.dtcDetailAccIdentSource.Find("DetailAccCode", DetailAccCode.Text) >= 0 Then
                         DetailAccDesc.Text = FrmBranchSrc.dtcDetailAccIdentSource.Current("detailaccdesc")
                     End If
                 Else
@@ -218,7 +224,7 @@ Friend Class frmBranchInfoIns
                 frmBranchSrc = System.Windows.Forms.Application.OpenForms("frmBranches")
                 If (frmBranchSrc.dtcDetailAccIdentSource.Count <> 0) Then frmBranchSrc.dtcDetailAccIdentSource.MoveFirst()
                 frmBranchSrc.dtcDetailAccIdentSource.Position = frmBranchSrc.dtcDetailAccIdentSource.Find("DetailAccCode", DetailAccCode.Text)
-                If frmBranchSrc.dtcDetailAccIdentSource.Position = 0 Then
+                If frmBranchSrc.dtcDetailAccIdentSource.Find("DetailAccCode", DetailAccCode.Text) < 0 Then
                     Message.Msg("شماره حساب تفصيل معتبر وارد كنيد", MsgBoxStyle.OkOnly)
                     DetailAccDesc.Text = ""
                     DetailAccCode.Text = 0
@@ -379,6 +385,7 @@ Friend Class frmBranchInfoIns
         X = ExecuteX(Sqlstatment, False, 200, False, True, 0, Nothing)
         If X < 0 Then
             MsgBox("ERROR")
+            Exit Sub
         End If
         FrmBranchSrc = System.Windows.Forms.Application.OpenForms("frmBranches")
 
