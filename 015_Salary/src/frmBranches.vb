@@ -93,7 +93,9 @@ Friend Class frmBranches
 		' Set before frmBranchInfo is opened; insert uses 2, and cmdMod_Click uses 3.
 		Pub1.state = 2
 		Dim BranchInfoForm As New frmBranchInfo()
-        If PP_Public.BranchType = 1 Then
+        If DtcBranchSource.Count = 0 Then
+            BranchInfoForm.outcall(IIf(PP_Public.BranchType = 1, 1, 2), 0, "", 0, 0, 0, "", "", "")
+        ElseIf PP_Public.BranchType = 1 Then
             ' The fields of the current row are passed on insert too; type 1 adds the work fields,
             ' while type 2 passes them blank.
             BranchInfoForm.outcall(1, CType(DtcBranchSource.Current("BranchCode"), Integer),
