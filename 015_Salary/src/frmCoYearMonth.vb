@@ -86,6 +86,7 @@ Friend Class frmCoYearMonth
         Return Str(Val(Text))
     End Function
     Private Sub m_Save_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles m_save.Click
+        If Not UserAcR.IsRead Then Message.eMsg(Message.enmMssg.enuNoAccess, MsgBoxStyle.OkOnly) : Exit Sub
         Select Case RepNo
             Case 2
                 Report1.SelectionFormula = " {QR2_001.Yeeaar} = " & FormulaNumber(yeeaar.Text) & " And {QR2_001.Moonth} = " & Str(Moonth.SelectedIndex + 1) & " And {QR2_001.Pcode} >=  " & FormulaNumber(FPcode.Text) & " And {QR2_001.Pcode} <=  " & FormulaNumber(TPcode.Text)
@@ -120,6 +121,7 @@ Friend Class frmCoYearMonth
             Cursor = Windows.Forms.Cursors.WaitCursor
             Report1.Connect = Pub1.objConnect.RepCon
             Report1.Formulas(10) = "UserName ='" & Pub1.MyUserName & "'"
+            On Error Resume Next
             Report1.Action = 1
             Cursor = Windows.Forms.Cursors.Default
             If Err.Number > 0 Then
