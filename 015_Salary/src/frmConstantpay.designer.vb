@@ -54,7 +54,8 @@ Partial Class frmConstantpay
 	<System.Diagnostics.DebuggerStepThrough()> _
 	Private Sub InitializeComponent()
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmConstantpay))
-		Me.ToolTip1 = New System.Windows.Forms.ToolTip
+		Me.components = New System.ComponentModel.Container
+		Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
 		Me.m_save = New System.Windows.Forms.Button
 		Me.m_exit = New System.Windows.Forms.Button
 		Me.L6 = New System.Windows.Forms.GroupBox
