@@ -5,11 +5,17 @@ Friend Class frmConstantpay
 	Inherits DevExpress.XtraEditors.XtraForm
 	Dim pconst As DataTable
     Dim UserAcR As Pub1.typAccess
+    Private pconstShown As Boolean
     ''' <summary>
-    ''' Runs on every activation, not once. It refills the fields from pconst as loaded in Load and
-    ''' re-enables m_save after a save has disabled it.
+    ''' Runs on every activation, not once. It fills the fields from pconst as loaded in Load on the
+    ''' first activation only, and re-enables m_save after a save has disabled it.
     ''' </summary>
     Private Sub frmConstantpay_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+        If pconstShown Then
+            m_save.Enabled = True
+            Exit Sub
+        End If
+        pconstShown = True
         If pconst.Rows.Count = 0 Then
             CYear.Text = ""
             CoeFriday.Text = ""
@@ -80,6 +86,7 @@ Friend Class frmConstantpay
         ' A negative result is treated as failure.
         If SQLLib.ExecuteX(SqlSelect) < 0 Then
             MsgBox("ثبت انجام نشد")
+            Exit Sub
         End If
 
         Pub1.CurYear = (Val(CYear.Text))
