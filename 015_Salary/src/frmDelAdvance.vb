@@ -133,7 +133,7 @@ Friend Class frmDelAdvance
 			
 L1: 
 			m_save.Enabled = False
-			MyTranS.Rollback()
+			If Not MyTranS Is Nothing Then MyTranS.Rollback()
 			MsgBox("برگشت انجام نشد")
 		End If
 	End Sub
