@@ -30,10 +30,10 @@ Friend Class frmDepEdit
             GoTo Exit_Function
         End If
 
-        ' The duplicate check runs only when adding. In edit mode the unit's own row would always
-        ' match its code.
-        If State_ = 2 Then
-            dtblTmp = SQLLib.UseX("P_Chart", "DepCode=" & DepCode.Text, Nothing, "", 0, 200, False, 3600)
+        ' The duplicate check runs when adding and when editing. In edit mode the unit's own row
+        ' is excluded, since it would always match its code.
+        If State_ = 2 Or State_ = 3 Then
+            dtblTmp = SQLLib.UseX("P_Chart", "DepCode=" & DepCode.Text & If(State_ = 3, " and DepId<>" & Mid(currentNode.Name, 2), ""), Nothing, "", 0, 200, False, 3600)
             If dtblTmp.Rows.Count > 0 Then
                 Message.Msg("اين كد قبلا تعريف شده است.كد ديگري را انتخاب كنيد", MsgBoxStyle.OkOnly)
                 GoTo Exit_Function
@@ -161,7 +161,7 @@ Exit_Function:
                 If SQLLib.ExecuteX(Temp, False, 200, False, True, ErrCode, Nothing) < 0 Then GoTo Err_Handler
             Case 3
                 Temp = "UPDATE P_Chart SET DepCode=" & DepCodeValue.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",DepDesc='" & Replace(DepDesc.Text, "'", "''") & "',JobCode='" & Replace(txtJobCode.Text, "'", "''") & "',ManagPcode=" & IIf(Trim(MPcode.Text) = "", "Null", ManagPcode.ToString(System.Globalization.CultureInfo.InvariantCulture)) & ",Detail=" & DetailCode.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE DepId=" & Mid(currentNode.Name, 2)
-                If SQLLib.ExecuteX(Temp, False, 200, False, True, 0, Nothing) < 0 Then GoTo Err_Handler
+                If SQLLib.ExecuteX(Temp, False, 200, False, True, ErrCode, Nothing) < 0 Then GoTo Err_Handler
                 ' The tree shows the description, a space, then the code, for example "Finance
                 ' 12".
                 currentNode.Text = DepDesc.Text & " " & DepCode.Text
