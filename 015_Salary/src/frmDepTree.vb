@@ -78,7 +78,9 @@ Friend Class frmDepTree
                     Depth(Int(Mid(ParentKey, 2))) + 1
                 ' The image index is depth plus one, capped at 10, the last image in ImageList1.
                 ' For example, a top-level unit has depth 2 and gets image 3.
-                TreeView1.Nodes.Add("R" & row.Item("DepId"), row.Item("DepDesc") & " " & row.Item("DepCode"), IIf(Depth(row.Item("DepId")) > 9, 10, Depth(row.Item("DepId")) + 1))
+                If TreeView1.Nodes.IndexOfKey("R" & row.Item("DepId")) < 0 Then
+                    TreeView1.Nodes.Add("R" & row.Item("DepId"), row.Item("DepDesc") & " " & row.Item("DepCode"), IIf(Depth(row.Item("DepId")) > 9, 10, Depth(row.Item("DepId")) + 1))
+                End If
             Next
         Else
             RecordTree = JMPUB.SQLLib.UseX("P_Chart", "PDepId=" + Mid(ParentKey, 2), Nothing, "", 0, 200, False, 3600)
@@ -150,6 +152,10 @@ Friend Class frmDepTree
 	
 	Public Sub pop_del()
 		Dim MyRecord, QSql As String
+		If currentNode.Name = "R0" Then
+			MsgBox("اين حذف مورد قبول نيست.")
+			Exit Sub
+		End If
 		If UserAcR.IsDel = False Then
 			MsgBox("اجازه حذف نداريد")
 			Exit Sub
@@ -158,11 +164,12 @@ Friend Class frmDepTree
         If JMPUB.Message.Msg(MyRecord, MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then
 			Exit Sub
 		End If
-        ' This removes the unit's own row, and the next statement removes the rows whose parent is
-        ' this unit.
+        ' This removes the unit's own row, and the next statements remove all rows below this
+        ' unit.
         QSql = "DELETE FROM P_Chart WHERE DepId=" + Mid(currentNode.Name, 2)
         JMPUB.SQLLib.ExecuteX(QSql, False, 200, False, True, 0, Nothing)
 
+        DeleteDescendants(Mid(currentNode.Name, 2))
         QSql = "DELETE FROM P_Chart WHERE PDepId=" + Mid(currentNode.Name, 2)
         JMPUB.SQLLib.ExecuteX(QSql, False, 200, False, True, 0, Nothing)
 
@@ -173,6 +180,15 @@ Friend Class frmDepTree
 	End Sub
 	
 	
+    ' Removes every row below the given unit, the deepest rows first.
+    Private Sub DeleteDescendants(ByVal DepId As String)
+        Dim RecordChild As DataTable = JMPUB.SQLLib.UseX("P_Chart", "PDepId=" + DepId, Nothing, "", 0, 200, False, 3600)
+        For Each row As DataRow In RecordChild.Rows
+            DeleteDescendants(row.Item("DepId").ToString)
+        Next
+        JMPUB.SQLLib.ExecuteX("DELETE FROM P_Chart WHERE PDepId=" + DepId, False, 200, False, True, 0, Nothing)
+    End Sub
+
 	Public Sub pop_Modify()
         If UserAcR.IsMod = False Then
             MsgBox("اجازه اصلاح نداريد")
@@ -201,6 +217,19 @@ Friend Class frmDepTree
 	Public Sub pop_paste()
         Dim RecordPaste As DataTable
         Dim QSql As String
+        If Operation <> "Cut" AndAlso Operation <> "Copy" Then
+            Exit Sub
+        End If
+        If Operation = "Cut" Then
+            Dim N As TreeNode = currentNode
+            Do While N IsNot Nothing
+                If N Is ClipNode Then
+                    MsgBox("اين برش مورد قبول نيست.")
+                    Exit Sub
+                End If
+                N = N.Parent
+            Loop
+        End If
         IsClip = False
 
         ' Cut only changes the parent of the existing row. Copy inserts a new row from the
