@@ -88,7 +88,7 @@ Friend Class frmDocTashim
                               fgList.TextMatrix(RowNo, clArticle), _
                               fgList.TextMatrix(RowNo, clid))
 
-            ElseIf fgList.TextMatrix(RowNo, clFlag) = "ADD" And fgList.TextMatrix(RowNo, clDetail) <> "" And fgList.TextMatrix(RowNo, clAst) <> "" And fgList.TextMatrix(RowNo, clDiv) <> "" And fgList.TextMatrix(RowNo, clArticle) <> "" Then
+            ElseIf fgList.TextMatrix(RowNo, clFlag) = "ADD" And fgList.TextMatrix(RowNo, clDetail) <> "" And fgList.TextMatrix(RowNo, clAst) <> "" Then
              
                 slq = "INSERT P_DocTashim( Detail , Ast , Div , Article ) " & _
                       "Values( @p0, @p1, @p2, @p3 )"
@@ -184,6 +184,7 @@ Err1:
                 fgList.Rows = fgList.Rows + 1
                 fgList.TopRow = fgList.Rows - 1
                 fgList.Row = fgList.Rows - 1
+                fgList.TextMatrix(fgList.Row, clFlag) = "ADD"
         End Select
     End Sub
 
@@ -191,7 +192,7 @@ Err1:
 
         Select Case EventArgs.Col
             Case clDiv
-                Call PrgKeyPress(AscW(EventArgs.KeyChar), KeyMode.PrgDate)
+                Call PrgKeyPress(AscW(EventArgs.KeyChar), KeyMode.tNumAndDot)
             Case clArticle
                 Call PrgKeyPress(AscW(EventArgs.KeyChar), KeyMode.PrgInt)
             Case Else
