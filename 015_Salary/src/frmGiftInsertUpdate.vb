@@ -34,9 +34,9 @@ Friend Class frmGiftInsertUpdate
             Call ExecuteX(Mystr, False, 200, False, True, 0, Nothing)
 
 
-            ' The grid reloads on year and month only, without the IsStored filter that Retrieve
+            ' The grid reloads on year, month and the same IsStored filter that Retrieve
             ' applies.
-            ystr = " Yeeaar = " & Str(Val(Me.txtYear.Text)) & " And Moonth = " & Str(Me.cbmonth.SelectedIndex + 1)
+            ystr = " Yeeaar = " & Str(Val(Me.txtYear.Text)) & " And Moonth = " & Str(Me.cbmonth.SelectedIndex + 1) & " And IsStored =" & IIf(Me.ChkGiftStored.Checked, "1", "0")
 
 
             Call ReportFGOLE("P_PGift_v1", vsfQ_Gift, ystr, False, True, False, -1, 1, Nothing, "")
@@ -58,7 +58,7 @@ Friend Class frmGiftInsertUpdate
 
         If Message.Msg(Mystr, vbYesNo) = vbYes Then
             ' With no month chosen, SelectedIndex + 1 is 0, so the filter reads Moonth = 0.
-            wstr = "Yeeaar = " & Str(Val(Me.txtYear.Text)) & " And Moonth = " & Str(Me.cbmonth.SelectedIndex + 1)
+            wstr = "Yeeaar = " & Str(Val(Me.txtYear.Text)) & " And Moonth = " & Str(Me.cbmonth.SelectedIndex + 1) & " And IsStored =" & IIf(Me.ChkGiftStored.Checked, "1", "0")
 
             Mystr = "Delete from P_PGift where " & wstr
 
