@@ -377,7 +377,7 @@
         '
         'OpenFileDialogExcel
         '
-        Me.OpenFileDialogExcel.DefaultExt = "*.XlSX|*.XLS"
+        Me.OpenFileDialogExcel.DefaultExt = "xls"
         Me.OpenFileDialogExcel.Filter = "Excel|*.Xls|Excel 2007|*.Xlsx"
         Me.OpenFileDialogExcel.Title = "تعیین مسیر فایل اکسل"
         '
