@@ -13,6 +13,7 @@ Friend Class frmMakeBankDisk
     Inherits DevExpress.XtraEditors.XtraForm
     Dim DSKpath As String
     Dim DSWpath As String
+    Dim DskSuffix As String
     Dim TxtLine As String
     Dim MaxWork As Double
     Dim InsRecNo As Integer
@@ -137,7 +138,7 @@ Friend Class frmMakeBankDisk
         End Select
         m_saveText.Enabled = False
         m_Save.Enabled = False
-        If FolderBrowserDialogTextDBF.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        If FolderBrowserDialogTextDBF.ShowDialog() <> Windows.Forms.DialogResult.OK Then m_saveText.Enabled = True : m_Save.Enabled = True : Exit Sub
         Text1.Text = FolderBrowserDialogTextDBF.SelectedPath
         '-OP Total table--------------------------------------
         TRooz = 0
@@ -156,8 +157,8 @@ Friend Class frmMakeBankDisk
         ' Must run before the two Fill calls. It copies the empty templates into the chosen folder
         ' and points DSKpath and DSWpath at that folder.
         CopyBlankDBF()
-        ' FillDSKKAR takes its rows from rsQ81 and FillDSKWOR from rsQ80. FillDSKWOR reuses the
-        ' progress bar range that FillDSKKAR set, so this order matters.
+        ' FillDSKKAR takes its rows from rsQ81 and FillDSKWOR from rsQ80. FillDSKWOR uses the
+        ' progress bar that FillDSKKAR shows, so this order matters.
         FillDSKKAR()
         FillDSKWOR()
         ' Compares the workshop totals against the sums over the employee rows, including dsk_num
@@ -202,6 +203,7 @@ Friend Class frmMakeBankDisk
                 If rsQ80.Rows.Count = 0 Then
                     MsgBox("اطلاعاتي براي ساخت فايل معوقه موجود نيست يا معوقه محاسبه نشده است ")
                     labeldelay.Visible = False
+                    m_saveText.Enabled = True : m_Save.Enabled = True
                     Exit Sub
                 End If
 
@@ -209,6 +211,7 @@ Friend Class frmMakeBankDisk
                 If rsQ81.Rows.Count = 0 Then
                     MsgBox("اطلاعاتي براي ساخت فايل معوقه موجود نيست يا معوقه محاسبه نشده است ")
                     labeldelay.Visible = False
+                    m_saveText.Enabled = True : m_Save.Enabled = True
                     Exit Sub
                 End If
                 '-OP Total table--------------------------------------
@@ -244,6 +247,8 @@ Friend Class frmMakeBankDisk
             labeldelay.Visible = False
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
+        m_saveText.Enabled = True
+        m_Save.Enabled = True
         m_exit.Focus()
         Err.Clear()
         F = New FrmDiskinf
@@ -255,6 +260,8 @@ Friend Class frmMakeBankDisk
         Exit Sub
 L0:
         labeldelay.Visible = False
+        m_saveText.Enabled = True
+        m_Save.Enabled = True
         ' Error 53 is "file not found" and error 70 is "permission denied". Both point at the DBF
         ' files.
         If Err.Number = 70 Or Err.Number = 53 Then
@@ -445,10 +452,12 @@ L0:
 
     ''' <summary>
     ''' DSKKAR_.dbf and DSKWOR_.dbf must exist, with no records, in the application folder. They are
-    ''' copied over DSKKAR.dbf and DSKWOR.dbf in the folder in Text1.
+    ''' copied over DSKKAR.dbf and DSKWOR.dbf (with the month number added for late payments) in
+    ''' the folder in Text1.
     ''' </summary>
     Sub CopyBlankDBF(Optional ByRef ISDelay As Boolean = False, Optional ByRef DelayMonth As Int16 = 0)
 
+        DskSuffix = IIf(ISDelay, Trim(Str(DelayMonth)), "")
         DSKpath = My.Application.Info.DirectoryPath & "\DSKKAR_.dbf"
         DSWpath = My.Application.Info.DirectoryPath & "\DSKWOR_.dbf"
         If My.Computer.FileSystem.FileExists(DSKpath) Then
@@ -469,8 +478,8 @@ L0:
             My.Computer.FileSystem.DeleteFile(Text1.Text & IIf(Microsoft.VisualBasic.Right(Text1.Text, 1) = ("\"), "", "\") & "DSKWOR" & IIf(ISDelay, Trim(Str(DelayMonth)), "") & ".dbf", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
         End If
         ' The True argument overwrites any existing target file.
-        My.Computer.FileSystem.CopyFile(DSKpath, Text1.Text & IIf(Microsoft.VisualBasic.Right(Text1.Text, 1) = ("\"), "DSKKAR.dbf", "\DSKKAR.dbf"), True)
-        My.Computer.FileSystem.CopyFile(DSWpath, Text1.Text & IIf(Microsoft.VisualBasic.Right(Text1.Text, 1) = ("\"), "DSKWOR.dbf", "\DSKWOR.dbf"), True)
+        My.Computer.FileSystem.CopyFile(DSKpath, Text1.Text & IIf(Microsoft.VisualBasic.Right(Text1.Text, 1) = ("\"), "", "\") & "DSKKAR" & DskSuffix & ".dbf", True)
+        My.Computer.FileSystem.CopyFile(DSWpath, Text1.Text & IIf(Microsoft.VisualBasic.Right(Text1.Text, 1) = ("\"), "", "\") & "DSKWOR" & DskSuffix & ".dbf", True)
         ' The Visual FoxPro OLE DB provider takes a folder as its Data Source and finds dskkar and
         ' dskwor by table name. That is why only the folder is kept here.
         DSKpath = Text1.Text
@@ -510,7 +519,7 @@ L0:
                     New System.Data.Common.DataColumnMapping("dsk_prate", "dsk_prate")})}
         da.TableMappings.AddRange(tableMappings)
         '******* Change your query here *********
-        da.SelectCommand = New System.Data.OleDb.OleDbCommand("SELECT     dskkar.*" & vbCrLf & "FROM         dskkar", cnB)
+        da.SelectCommand = New System.Data.OleDb.OleDbCommand("SELECT     dskkar" & DskSuffix & ".*" & vbCrLf & "FROM         dskkar" & DskSuffix, cnB)
         ' Only new rows reach the DBF on Update, through the insert command built from the SELECT.
         da.InsertCommand = New OleDb.OleDbCommandBuilder(da).GetInsertCommand()
         ' The template is empty, so Fill mainly supplies the column layout for NewRow.
@@ -588,9 +597,10 @@ L0:
                     New System.Data.Common.DataColumnMapping("dsw_bime", "dsw_bime"), New System.Data.Common.DataColumnMapping("dsw_prate", "dsw_prate")})}
         da.TableMappings.AddRange(tableMappings)
         '******* Change your query here *********
-        da.SelectCommand = New System.Data.OleDb.OleDbCommand("SELECT     Dskwor.*" & vbCrLf & "FROM         Dskwor", cnB)
+        da.SelectCommand = New System.Data.OleDb.OleDbCommand("SELECT     Dskwor" & DskSuffix & ".*" & vbCrLf & "FROM         Dskwor" & DskSuffix, cnB)
         da.InsertCommand = New OleDb.OleDbCommandBuilder(da).GetInsertCommand()
         da.Fill(dt)
+        ProgressBar1.Maximum = rsQ80.Rows.Count
         For Each rw As DataRow In rsQ80.Rows
             Application.DoEvents()
             ProgressBar1.Value = cnt1
