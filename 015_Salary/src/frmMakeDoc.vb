@@ -433,6 +433,8 @@ Friend Class frmMakeDoc
                 GoTo ErrorP
             End If
         Else
+            If Not FuncTrans Is Nothing AndAlso Not FuncTrans.Connection Is Nothing Then FuncTrans.Rollback()
+            m_save.Enabled = True
             Msg = "عدم ثبت سند حسابداري "
             mybuttons = MsgBoxStyle.OkOnly
             JMPUB.Message.Msg(Msg, mybuttons)
