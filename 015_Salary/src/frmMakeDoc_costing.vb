@@ -104,6 +104,7 @@ Friend Class frmMakeDoc_costing
         ' keeps this month's rows even when the voucher is rolled back.
         If Make_Doc() Then
             MyTrans = JMPUB.Pub1.MyCn.BeginTransaction()
+            Trn = True
 
             ' The old temporary voucher is deleted inside the same transaction as the new insert,
             ' so a rollback restores it if the user declines or the insert fails.
@@ -123,14 +124,17 @@ Friend Class frmMakeDoc_costing
                 ' Declining rolls back both the new voucher and the deletion of the old one.
                 If Answer <> 6 Then
                     MyTrans.Rollback()
+                    Trn = False
                     JMPUB.Message.Msg("عدم ثبت سند حسابداري ")
                 Else
                     MyTrans.Commit()
+                    Trn = False
                     JMPUB.Message.Msg("سند حسابداري ثبت شد")
                 End If
 
             Else
                 MyTrans.Rollback()
+                Trn = False
                 JMPUB.Message.Msg("عدم ثبت سند حسابداري ")
                 Dim FF As New frmDocProblem
                 FF.outcall(CShort(Yeeaar.Text), Me.Moonth.SelectedIndex + 1)
@@ -142,6 +146,7 @@ Friend Class frmMakeDoc_costing
             FF.outcall(CShort(Yeeaar.Text), Me.Moonth.SelectedIndex + 1)
         End If
 
+        Me.m_Save.Enabled = True
         Exit Sub
 L0:
         If Not JMPUB.SQLLib.CheckAdoErr(Err, ErrLevel) Then
@@ -160,6 +165,7 @@ L1:
         MsgX = "CmdSAve: Can't Complete The Operations!"
         JMPUB.SQLLib.PushErr(MsgX, ErrLevel)
         DevTools.QueryErrors(False)
+        Me.m_Save.Enabled = True
     End Sub
 
     Function Make_Doc() As Boolean
@@ -213,6 +219,7 @@ L0:
         Rsd = JMPUB.SQLLib.UseX("P_CostDoc", " Yeeaar = " & Yeeaar.Text & " and  moonth  = " & Str(Me.Moonth.SelectedIndex + 1), OwnTrans)
         If Rsd.Rows.Count = 0 Then
             JMPUB.SQLLib.ExecuteX(" Z_AutoDocErrorHandle 600 ", , , , , , OwnTrans)
+            Exit Function
 
         Else
             TD = Rsd.Rows(0)("DocNo")
