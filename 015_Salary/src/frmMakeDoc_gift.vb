@@ -90,19 +90,23 @@ Partial Friend Class frmMakeDoc_gift
         ' Make_Doc runs outside the transaction, so its staging work stays even when the voucher
         ' is later rolled back.
         If Make_Doc() Then
-            mTrans = MyCn.BeginTransaction()
+            mTrans = MyCn.BeginTransaction() : m2Trans = True
 
             ' All parts of the old temporary voucher are removed by the same FinancYear and
             ' tempDocNo key inside mTrans. Declining at the prompt below brings them back.
             If FinancYear_ <> "" Then
                 mSql = " Update P_pGift Set DocYear = Null , DocNo = Null Where Yeeaar = " & Val(Yeeaar.Text) & " And Moonth = " & Str(Moonth.SelectedIndex + 1)
                 SQLLib.ExecuteX(mSql, False, 200, False, True, 0, mTrans)
+                If SQLLib.SqlError < 0 Then Err.Raise(SQLLib.SqlError, , " Sql Error ")
                 mSql = " Delete from A_AccAutoDocId Where Financyear = " & Val(FinancYear_) & " And tempDocNo = " & TempDocNo_
                 SQLLib.ExecuteX(mSql, False, 200, False, True, 0, mTrans)
+                If SQLLib.SqlError < 0 Then Err.Raise(SQLLib.SqlError, , " Sql Error ")
                 mSql = " Delete from A_AccDocItems Where Financyear = " & Val(FinancYear_) & " And tempDocNo = " & TempDocNo_
                 SQLLib.ExecuteX(mSql, False, 200, False, True, 0, mTrans)
+                If SQLLib.SqlError < 0 Then Err.Raise(SQLLib.SqlError, , " Sql Error ")
                 mSql = " Delete from A_AccDocuments Where Financyear = " & Val(FinancYear_) & " And tempDocNo = " & TempDocNo_
                 SQLLib.ExecuteX(mSql, False, 200, False, True, 0, mTrans)
+                If SQLLib.SqlError < 0 Then Err.Raise(SQLLib.SqlError, , " Sql Error ")
             End If
             ' ErrLevel + 1 is an expression, so the ByRef parameter receives a copy and the
             ' caller's ErrLevel is not changed.
@@ -111,12 +115,12 @@ Partial Friend Class frmMakeDoc_gift
                 ' undoes both the insert and the deletion of the old voucher.
                 res_ = JMPUB.Message.Msg("سند شماره " & Str(TD) & "توليد شد.آيا ثبت شود ؟", MsgBoxStyle.YesNo)
                 If res_ <> MsgBoxResult.Yes Then
-                    mTrans.Rollback() : JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly) : Exit Sub
+                    mTrans.Rollback() : m2Trans = False : JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly) : Exit Sub
                 End If
-                mTrans.Commit() : JMPUB.Message.Msg("سند حسابداري ثبت شد", MsgBoxStyle.OkOnly)
+                mTrans.Commit() : m2Trans = False : JMPUB.Message.Msg("سند حسابداري ثبت شد", MsgBoxStyle.OkOnly)
 
             Else
-                mTrans.Rollback() : JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly) : GoTo Err_Done
+                mTrans.Rollback() : m2Trans = False : JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly) : GoTo Err_Done
             End If
         Else
             JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly)
@@ -181,6 +185,7 @@ Err_Renamed:
         RSDoc_ = SQLLib.UseX("P_GiftDoc", " Yeeaar = " & Val(Yeeaar.Text) & " and  moonth  = " & Str(Moonth.SelectedIndex + 1), OwnTrans)
         If RSDoc_.Rows.Count = 0 Then
             SQLLib.ExecuteX(" Z_AutoDocErrorHandle 600 ", False, 200, False, True, 0, OwnTrans)
+            Exit Function
         Else
             TD = RSDoc_.Rows(0)("DocNo")
         End If
