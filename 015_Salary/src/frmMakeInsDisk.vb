@@ -302,6 +302,11 @@ Friend Class frmMakeInsDisk
             m_exit.Focus()
             Exit Sub
 L0:         labeldelay.Visible = False
+            ProgressBar1.Visible = False
+            ProgressBar2.Visible = False
+            m_Save.Enabled = True
+            m_saveText.Enabled = True
+            Me.Cursor = System.Windows.Forms.Cursors.Default
             ' Error 53 is file not found and 70 is permission denied. Both are reported as missing
             ' templates in the application folder.
             If Err.Number = 70 Or Err.Number = 53 Then
@@ -311,11 +316,6 @@ L0:         labeldelay.Visible = False
     MsgBoxStyle.OkOnly Or MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxRtlReading)
                 Err.Clear()
             Else
-                ProgressBar1.Visible = False
-                ProgressBar2.Visible = False
-                m_Save.Enabled = True
-                m_saveText.Enabled = True
-                Me.Cursor = System.Windows.Forms.Cursors.Default
                 MsgBox(Err.Number & "  " & Err.Description)
                 Err.Clear()
             End If
@@ -389,6 +389,7 @@ L0:         labeldelay.Visible = False
 
             ' File numbers 1 and 2 are fixed. OpenFile also uses number 1, so it cannot run during
             ' this export. Output mode truncates any existing file.
+            Try
             FileOpen(1, DSWTXT, OpenMode.Output)
             FileOpen(2, DSKTXT, OpenMode.Output)
             Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -412,7 +413,7 @@ L0:         labeldelay.Visible = False
                         ' Only these four fields pass through Win2Dos_local, which also replaces
                         ' commas. Other columns are written as they are, and a comma inside them
                         ' would add an extra field.
-                        fld = fld & Win2Dos_local(Trim(dr(Tslh))) & ","
+                        fld = fld & Win2Dos_local(Trim(IIf(IsDBNull(dr(Tslh)), "", dr(Tslh)))) & ","
 
                     Else
 
@@ -420,7 +421,7 @@ L0:         labeldelay.Visible = False
                              Type.GetTypeCode(rs81.Columns(Tslh).DataType) = TypeCode.Char Then
                             fld = fld & Trim(Str(dr(Tslh))) & ","
                         Else
-                            fld = fld & Trim(dr(Tslh)) & ","
+                            fld = fld & Trim(IIf(IsDBNull(dr(Tslh)), "", dr(Tslh))) & ","
                         End If
                     End If
                 Next
@@ -458,7 +459,7 @@ L0:         labeldelay.Visible = False
                              Type.GetTypeCode(rs80.Columns(Tslh).DataType) = TypeCode.Char Then
                             fld = fld & Trim(Str(dr(Tslh))) & ","
                         Else
-                            If Trim(dr(Tslh)) <> "" Then
+                            If Not IsDBNull(dr(Tslh)) AndAlso Trim(dr(Tslh)) <> "" Then
                                 fld = fld & Trim(dr(Tslh)) & ","
                             Else
                                 fld = fld & dr(Tslh) & ","
@@ -479,6 +480,15 @@ L0:         labeldelay.Visible = False
             ' Both files are closed only after the message box is dismissed.
             FileClose(1)
             FileClose(2)
+            Catch ex As Exception
+                FileClose(1)
+                FileClose(2)
+                ProgressBar1.Visible = False
+                ProgressBar2.Visible = False
+                Cursor = System.Windows.Forms.Cursors.Default
+                m_saveText.Enabled = True
+                MsgBox(ex.Message)
+            End Try
 
 
         End With
