@@ -189,7 +189,7 @@ Friend Class frmMakeMaliatDisk
         TDD = 0 : DD = 0
         TMash = 0 : Mash = 0
         TBime = 0 : Bime = 0
-        Dim Dispstr As String = "اطلاعات ماليات منتقل شد براي ساخت فايل ماهانه وگرفتن گزارش به مسير" & vbCrLf & DSKpath & vbCrLf & "رفته وبرنامه PTSClient.EXE رااجراکرده پس از گرفتن پرينت ازخلاصه ليست حقوق براي ايجادوارسال فايل به واحدمالياتي اقدام فرماييد "
+        Dim Dispstr As String = "اطلاعات ماليات منتقل شد براي ساخت فايل ماهانه وگرفتن گزارش به مسير" & vbCrLf & Text1.Text & vbCrLf & "رفته وبرنامه PTSClient.EXE رااجراکرده پس از گرفتن پرينت ازخلاصه ليست حقوق براي ايجادوارسال فايل به واحدمالياتي اقدام فرماييد "
         Application.DoEvents()
         Me.Cursor = Cursors.Default
         m_exit.Focus()
@@ -297,6 +297,7 @@ LocalError:
         End If
         rsQ811 = JMPUB.SQLLib.SelectX("QR81_01 " & TxtYeeaar.Text & " , " & txtMoonth & " , " & txtBranch.Text)
 
+        Try
         FileOpen(1, DSKWOR0, OpenMode.Output)
         FileOpen(2, DSKKAR0, OpenMode.Output)
 
@@ -365,12 +366,14 @@ LocalError:
         Next
 
         MsgBox("دراين مسير انجام شد TEXT  ثبت فايل ها به صورت " & vbCr & DSKKAR0 & vbCr & DSKWOR0 & vbCr)
+        Finally
         ProgressBar1.Visible = False
         ProgressBar2.Visible = False
         Me.Cursor = Cursors.Default
         m_saveText.Enabled = True
         FileClose(1)
         FileClose(2)
+        End Try
 
     End Sub
     Public Function Win2Dos_local(ByRef S As String) As String
@@ -523,9 +526,9 @@ LocalError:
         Dim DT2 As New DataTable
 
         If CmbType.SelectedIndex = 0 Then
-            DT2 = JMPUB.SQLLib.SelectX("QR91_05  " & TxtYeeaar.Text & " , " & txtMoonth & " , " & (cmbTaxBank.SelectedIndex + 1).ToString & " , '" & DocDate.Text & "' , '" & Replace(txtaccount.Text, "'", "''") & "' , '" & Replace(txtshobeh.Text, "'", "''") & "' ,'" & Replace(txtCheqSerial.Text, "'", "''") & "' ,'" & txtcheqDate.Text & "'," & (CmbTaxPay.SelectedIndex + 1).ToString & "," & (CmbTaxPayType.SelectedIndex + 1).ToString)
+            DT2 = JMPUB.SQLLib.SelectX("QR91_05  " & TxtYeeaar.Text & " , " & txtMoonth & " , " & (cmbTaxBank.SelectedIndex + 1).ToString & " , '" & DocDate.Text & "' , '" & Replace(txtaccount.Text, "'", "''") & "' , '" & Replace(txtshobeh.Text, "'", "''") & "' ,'" & Replace(txtCheqSerial.Text, "'", "''") & "' ,'" & Replace(txtcheqDate.Text, "'", "''") & "'," & (CmbTaxPay.SelectedIndex + 1).ToString & "," & (CmbTaxPayType.SelectedIndex + 1).ToString)
         Else
-            DT2 = JMPUB.SQLLib.SelectX("QR91_Gift_Sum  " & TxtYeeaar.Text & " , " & txtMoonth & " , " & (cmbTaxBank.SelectedIndex + 1).ToString & " , '" & DocDate.Text & "' , '" & Replace(txtaccount.Text, "'", "''") & "' , '" & Replace(txtshobeh.Text, "'", "''") & "' ,'" & Replace(txtCheqSerial.Text, "'", "''") & "' ,'" & txtcheqDate.Text & "'," & (CmbTaxPay.SelectedIndex + 1).ToString & "," & (CmbTaxPayType.SelectedIndex + 1).ToString)
+            DT2 = JMPUB.SQLLib.SelectX("QR91_Gift_Sum  " & TxtYeeaar.Text & " , " & txtMoonth & " , " & (cmbTaxBank.SelectedIndex + 1).ToString & " , '" & DocDate.Text & "' , '" & Replace(txtaccount.Text, "'", "''") & "' , '" & Replace(txtshobeh.Text, "'", "''") & "' ,'" & Replace(txtCheqSerial.Text, "'", "''") & "' ,'" & Replace(txtcheqDate.Text, "'", "''") & "'," & (CmbTaxPay.SelectedIndex + 1).ToString & "," & (CmbTaxPayType.SelectedIndex + 1).ToString)
         End If
 
         CreateCSVFile(DT2, IO.Path.Combine(dirc, dd), False)
