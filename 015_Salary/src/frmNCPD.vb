@@ -152,6 +152,14 @@ Partial Friend Class frmNCPD
         cond = " Yeeaar = " & yeeaar.Text & " And Moonth = " & Str(Moonth.SelectedIndex + 1) & " And Pcode  = " & Val(pcode.Text) & " And PDType = " & Str(IIf(pdtype(0).Checked, 0, 1)) & " And PDCode = " & Str(CDbl(PayDef.SelectedValue))
         Nc = UseX("P_NCPayDef", cond)
         If Nc.Rows.Count = 0 Then
+            pid = UseX("P_personel", " idLeaveCause is Null And Pcode = " & Val(pcode.Text))
+            If pid.Rows.Count = 0 Then
+                Msg("كد پرسنلي را وارد كنيد")
+                pcode.Text = ""
+                FLname.Text = ""
+                pcode.Focus()
+                Exit Sub
+            End If
             s = "INSERT P_NCPayDef( " & _
                 "Yeeaar,Moonth,PDType,pdcode,Pcode,InAmount,AcAmount) " & _
                 "Values(" & yeeaar.Text & ", " & (Moonth.SelectedIndex + 1) & " ," & IIf(pdtype(0).Checked, 0, 1) & " ," & PayDef.SelectedValue & " ," & Val(pcode.Text) & " ," & Val(Amount.Text) & " ," & "0" & ")"
