@@ -45,6 +45,14 @@ Friend Class frmNCPD1
         Save_f = True
         Exit Function
 err_:
+        Dim ErrDesc As String = Err.Description
+        On Error GoTo -1
+        On Error Resume Next
+        If Not OwnTrans Is Nothing Then
+            OwnTrans.Rollback()
+            OwnTrans.Dispose()
+        End If
+        MsgBox("Error in function Save_f error is " & ErrDesc, , "خطا")
     End Function
 
     Public Function save(ByVal OwnTrans As System.Data.IDbTransaction) As Boolean
@@ -57,13 +65,17 @@ err_:
         For i = 1 To VSFlexGrid2.Rows - 1
             If VSFlexGrid2.get_TextMatrix(i, clchanged) = 1 Then
                 If VSFlexGrid2.get_TextMatrix(i, clnewFlag) = 1 Then
-                    strSQL = "Insert into P_NCPayDef (yeeaar,moonth,PCode,PDType,PDCode,InAmount,ACAmount,DescR  )  values(" & txtYear.Text & " , " & cboMonth.SelectedIndex + 1 & " , " & VSFlexGrid2.get_TextMatrix(i, 1) & " , " & VSFlexGrid2.get_TextMatrix(i, 6) & " , " & VSFlexGrid2.get_TextMatrix(i, 7) & " , " & Val(VSFlexGrid2.get_TextMatrix(i, 3)) & " , 0 , '" & Replace(VSFlexGrid2.get_TextMatrix(i, 5), "'", "''") & "')"
+                    strSQL = "Insert into P_NCPayDef (yeeaar,moonth,PCode,PDType,PDCode,InAmount,ACAmount,DescR  )  values(" & CShort(txtYear.Text) & " , " & cboMonth.SelectedIndex + 1 & " , " & VSFlexGrid2.get_TextMatrix(i, 1) & " , " & VSFlexGrid2.get_TextMatrix(i, 6) & " , " & VSFlexGrid2.get_TextMatrix(i, 7) & " , " & Val(VSFlexGrid2.get_TextMatrix(i, 3)) & " , 0 , '" & Replace(VSFlexGrid2.get_TextMatrix(i, 5), "'", "''") & "')"
                     NewCnt = NewCnt + 1
                 Else
-                    strSQL = "update P_NCPayDef set InAmount = " & Val(VSFlexGrid2.get_TextMatrix(i, 3)) & " ,DescR = '" & Replace(VSFlexGrid2.get_TextMatrix(i, 5), "'", "''") & "' where  PCode = " & VSFlexGrid2.get_TextMatrix(i, 1) & "and Yeeaar = " & txtYear.Text & "and moonth = " & cboMonth.SelectedIndex + 1 & " and PDType = " & VSFlexGrid2.get_TextMatrix(i, 6) & " and PDCode = " & VSFlexGrid2.get_TextMatrix(i, 7)
+                    strSQL = "update P_NCPayDef set InAmount = " & Val(VSFlexGrid2.get_TextMatrix(i, 3)) & " ,DescR = '" & Replace(VSFlexGrid2.get_TextMatrix(i, 5), "'", "''") & "' where  PCode = " & VSFlexGrid2.get_TextMatrix(i, 1) & "and Yeeaar = " & CShort(txtYear.Text) & "and moonth = " & cboMonth.SelectedIndex + 1 & " and PDType = " & VSFlexGrid2.get_TextMatrix(i, 6) & " and PDCode = " & VSFlexGrid2.get_TextMatrix(i, 7)
                     EditCnt = EditCnt + 1
                 End If
                 If SQLLib.ExecuteX(strSQL, False, 200, False, True, 0, OwnTrans) < 0 Then GoTo error_happened
+            End If
+        Next i
+        For i = 1 To VSFlexGrid2.Rows - 1
+            If VSFlexGrid2.get_TextMatrix(i, clchanged) = 1 Then
                 VSFlexGrid2.set_TextMatrix(i, clchanged, CStr(0))
                 VSFlexGrid2.set_TextMatrix(i, clnewFlag, CStr(0))
             End If
@@ -107,7 +119,7 @@ error_happened:
             End If
             Dim X As DataTable
             X = UseX("PF40_V1")
-            cond = " Yeeaar = " & txtYear.Text & " And Moonth = " & Str(cboMonth.SelectedIndex + 1)
+            cond = " Yeeaar = " & CShort(txtYear.Text) & " And Moonth = " & Str(cboMonth.SelectedIndex + 1)
             rsFish = UseX("P_Fish", cond)
             If rsFish.Rows.Count > 0 Then
                 Msg("براي اين ماه حقوق محاسبه شده است.ايجاد مشابه ممكن نيست", MsgBoxStyle.Exclamation)
@@ -212,12 +224,6 @@ err:
             Exit Sub
         End If
         Application.DoEvents()
-        Likesave.Enabled = True
-        txtYear.Enabled = False
-        cboMonth.Enabled = False
-        cboNoe.Enabled = False
-        Option1.Enabled = False
-        Option2.Enabled = False
         If changed = True Then
             answer = Msg("آيا از تغييرات صرفنظر شود؟         ", MsgBoxStyle.YesNo)
             If (answer <> MsgBoxResult.Yes) Then
@@ -226,6 +232,12 @@ err:
                 changed = False
             End If
         End If
+        Likesave.Enabled = True
+        txtYear.Enabled = False
+        cboMonth.Enabled = False
+        cboNoe.Enabled = False
+        Option1.Enabled = False
+        Option2.Enabled = False
         VSFlexGrid2.Rows = 1
         SQL = MakingCriteria()
         Application.DoEvents()
@@ -269,7 +281,7 @@ err:
 
 
         On Error GoTo err
-        MakingCriteria = CType(txtYear.Text & "," & CStr(cboMonth.SelectedIndex + 1) & ",", String) & CType(IIf(Option1.Checked = True, 0, 1), String)
+        MakingCriteria = CType(CStr(CShort(txtYear.Text)) & "," & CStr(cboMonth.SelectedIndex + 1) & ",", String) & CType(IIf(Option1.Checked = True, 0, 1), String)
         MakingCriteria = MakingCriteria & ", " & CType(IIf(cboNoe.Text <> "", cboNoe.SelectedValue, "default"), String)
         If VSFlexGrid1.get_ValueMatrix(VSFlexGrid1.Row, 1) <> "000000" Then
             AllFlag = False
@@ -399,7 +411,7 @@ err:
 
     Private Sub VSFlexGrid2_BeforeEdit(ByVal sender As Object, ByVal eventArgs As C1.Win.C1FlexGrid.RowColEventArgs) Handles VSFlexGrid2.BeforeEdit
         If VSFlexGrid2.get_TextMatrix(eventArgs.Row, clPCode) <> "" Then
-            rsFish = UseX("P_Fish", "pcode = " & VSFlexGrid2.get_TextMatrix(eventArgs.Row, clPCode) & " And Yeeaar = " & txtYear.Text & " AND Moonth = " & cboMonth.SelectedIndex + 1)
+            rsFish = UseX("P_Fish", "pcode = " & VSFlexGrid2.get_TextMatrix(eventArgs.Row, clPCode) & " And Yeeaar = " & CShort(txtYear.Text) & " AND Moonth = " & cboMonth.SelectedIndex + 1)
             If rsFish.Rows.Count > 0 Then
                 eventArgs.Cancel = True
             End If
@@ -487,6 +499,9 @@ err:
 
         Exit Sub
 err:
+        VSFlexGrid2.Redraw = RedrawSettings.flexRDDirect
+        If Not denoshan Is Nothing Then denoshan.Dispose()
+        If Not riz_ Is Nothing Then riz_.Dispose()
         If Not SQLLib.CheckAdoErr(Err, ErrCode, False) Then
             If Not SQLLib.CheckVBErr(ErrCode) Then
                 If Trim(strPCode) <> "" Then
