@@ -47,8 +47,12 @@ Friend Class frmNCPDid
         End If
         state = enuState.stAdd
 
-        frm.pdType_ = Data_ncSource.Current("PDType")
-        frm.pdCode_ = Data_ncSource.Current("PDCode")
+        If Data_ncSource.Count > 0 Then
+            frm.pdType_ = Data_ncSource.Current("PDType")
+            frm.pdCode_ = Data_ncSource.Current("PDCode")
+        Else
+            frm.pdType_ = RDShowType
+        End If
 
         frm.ShowDialog(Me)
     End Sub
@@ -115,9 +119,11 @@ er1:
         Data_ncSource.CancelEdit()
 
         ' Only these two error numbers show the in-use message. Any other error rolls back
-        ' without a message.
+        ' and shows the error number and description.
         If errnum = -2147217873 Or errnum = -547 Then
             MsgBox("به علت استفاده از اين كد، امكان حذف وجود ندارد")
+        Else
+            MsgBox(err_desc)
         End If
         DBGrid1.Focus()
     End Sub
