@@ -84,7 +84,7 @@ Friend Class frmNCinfo
         ind = ncpdid.Data_ncSource.Find("PDCode", BaseCode.Text)
 
         ncpdid.Data_ncSource.Position = ind
-        If ind = 0 Then
+        If ind = -1 Then
             state = 2
         Else
             BaseDesc.Text = ncpdid.Data_ncSource.Current("PDDesc")
