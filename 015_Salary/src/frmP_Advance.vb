@@ -211,10 +211,11 @@ Friend Class frmP_Advance
 		
 		counter1 = 0
 		counter2 = 0
-		If DetailAccCred.Text <> "" Then
+		If Val(DetailAccCred.Text) <> 0 Then
 			If Not Detail_valid(CInt(DetailAccCred.Text)) Then
 				MsgBox("كد تفضيل درست نمي باشد")
 				DetailAccCred.Focus()
+				Exit Sub
 			Else
 				'OK!!!!!!!!
 			End If
@@ -223,6 +224,7 @@ Friend Class frmP_Advance
 			If IsAstDet(CInt(AstAccCred.Text)) = -1 Then
 				MsgBox("كد معين درست نمي باشد")
 				AstAccCred.Focus()
+				Exit Sub
 			Else
 				If IsAstDet(CInt(AstAccCred.Text)) = 0 Then
 					DetailAccCred.Text = "0"
@@ -242,6 +244,21 @@ Friend Class frmP_Advance
 		Next 
 		
 		GenerateSequence()
+		
+		For row = 1 To fgAdvance.Rows - 1
+			If Not fgAdvance.get_RowHidden(row) Then
+				If Trim(fgAdvance.get_TextMatrix(row, 4)) = "" Or Not IsNumeric(fgAdvance.get_TextMatrix(row, 4)) Then
+					JMPUB.Message.Msg(" مساعده را وارد كنيد", MsgBoxStyle.OkOnly)
+					fgAdvance.Focus()
+					Exit Sub
+				End If
+				If JMPUB.SQLLib.UseX("P_Personel", "pcode=" & fgAdvance.get_TextMatrix(row, 1), Nothing, "", 0, 200, False, 3600).Rows.Count = 0 Then
+					JMPUB.Message.Msg("كد پرسنلي معتبر نيست", MsgBoxStyle.OkOnly)
+					fgAdvance.Focus()
+					Exit Sub
+				End If
+			End If
+		Next
 		
 		For row = 1 To fgAdvance.Rows - 1
 			'----------------- Deleting Row's Data From Accruels Table -----------------
@@ -327,6 +344,7 @@ Friend Class frmP_Advance
 			Cursor = System.Windows.Forms.Cursors.WaitCursor
 			Result = JMPUB.SQLLib.ExecuteX(sqL1, False, 2500, False, True, 1, Nothing)
 			If Result < 0 Then
+				If LCase(Microsoft.VisualBasic.Left(Trim(sqL1), 6)) = "insert" Then fgAdvance.set_TextMatrix(row, 6, 0)
 				JMPUB.Message.Msg("خطا در ثبت اطلاعات  ", MsgBoxStyle.OkOnly)
 				Cursor = System.Windows.Forms.Cursors.Default
 				Exit Sub
