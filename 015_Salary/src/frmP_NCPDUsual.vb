@@ -65,11 +65,9 @@ Save_Err:
                      Val(VSflexGrid2.TextMatrix(i, cltotPay)) & " , " & _
                       IIf(VSflexGrid2.TextMatrix(i, clActiveFlag), 1, 0) & " )"
                 Else
-                    ' Existing rows are found by PCode, PDType and PDCode, not by idNC.
+                    ' Existing rows are found by idNC.
                     QStr = "update P_NCPayDefUsual set InAmount = " & Val(VSflexGrid2.TextMatrix(i, clInAmount)) & " , totAmount = " & Val(VSflexGrid2.TextMatrix(i, cltotAmount)) & " , totPay = " & Val(VSflexGrid2.TextMatrix(i, cltotPay)) & " , ActiveFlag = " & (IIf(VSflexGrid2.TextMatrix(i, clActiveFlag), 1, 0)) & " where " _
-                    & " PCode = " & Val(VSflexGrid2.TextMatrix(i, clPCode)) _
-                    & " and PDType = " & Val(VSflexGrid2.TextMatrix(i, clPDType)) _
-                    & " and PDCode = " & Val(VSflexGrid2.TextMatrix(i, clPDCode))
+                    & " idNC = " & Val(VSflexGrid2.TextMatrix(i, clIDNC))
 
                 End If
 
@@ -118,7 +116,7 @@ err_save:
             Call Message.Msg(".اجازه حذف نداريد") : Exit Sub
         End If
 
-        Dim lngI, rownumber As Short
+        Dim lngI As Integer, rownumber As Short
         Dim QStr As String
 
         lngI = Val(VSflexGrid2.TextMatrix(VSflexGrid2.Row, clIDNC))
