@@ -135,7 +135,7 @@ Friend Class frmP_NCPDUsualNewMod
             txtYear.Text = IIf(IsDBNull(Nc.Rows(0).Item("CalcYear")), "", Nc.Rows(0).Item("CalcYear"))
             ' CalcMonth is stored 1-based and the combo is 0-based, so a stored 7 selects index 6,
             ' the seventh item added in outcall. Null leaves no month selected.
-            Moonth.SelectedIndex = IIf(IsDBNull(Nc.Rows(0).Item("CalcMonth")), -1, Nc.Rows(0).Item("CalcMonth") - 1)
+            Moonth.SelectedIndex = If(IsDBNull(Nc.Rows(0).Item("CalcMonth")), -1, CInt(Nc.Rows(0).Item("CalcMonth")) - 1)
             Call SetState(5)
 
         Else
