@@ -60,7 +60,7 @@ Friend Class frmRVacInsertUpdate
             Exit Sub
         End If
         ' A single row with a voucher blocks deleting the whole month.
-        For i = 0 To vsfQ_RVac.Rows - 1
+        For i = 1 To vsfQ_RVac.Rows - 1
             If vsfQ_RVac.TextMatrix(i, clDocNoDocYear).Trim <> "" Then
                 MsgBox("به دلیل موجود بودن سند مالی حذف یا اصلاح امکان پذیر نیست")
                 Exit Sub
