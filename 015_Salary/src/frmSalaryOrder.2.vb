@@ -118,8 +118,7 @@ Partial Friend Class frmSalaryOrder
             Call Message.Msg("شما اجازه صدور نداريد", MsgBoxStyle.OkOnly)
 
         Else
-            ' Any error raised from this point on jumps to Canerr, which only shows
-            ' Err.Description.
+            ' Any error raised from this point on jumps to Canerr.
             On Error GoTo Canerr
             Me.Cursor = Cursors.WaitCursor
             Report1.ReportFileName = My.Application.Info.DirectoryPath & "\..\Indiv\SalaryChap.rpt"
@@ -144,6 +143,7 @@ Partial Friend Class frmSalaryOrder
         End If
         Exit Sub
 Canerr:
+        Me.Cursor = Cursors.Default
         MsgBox(Err.Description)
     End Sub
     Private Sub idOrderType_KeyDown(sender As Object, e As KeyEventArgs) Handles idOrderType.KeyDown
