@@ -95,11 +95,11 @@ Partial Friend Class frmSalaryOrder
 
         CostCode.Text = IIf(dt.Rows(0).Item("costcode") = 0, "", dt.Rows(0).Item("costcode"))
 
-        DepIdTemp = IIf(dt.Rows(0).Item("depid") = 0, "", dt.Rows(0).Item("depid"))
+        DepIdTemp = IIf(dt.Rows(0).Item("depid") = 0, 0, dt.Rows(0).Item("depid"))
 
         idOrderType.SelectedValue = IIf(dt.Rows(0).Item("idordertype") = 0, "", dt.Rows(0).Item("idordertype"))
 
-        jobIdTemp = IIf(dt.Rows(0).Item("idjobcode") = 0, "", dt.Rows(0).Item("idjobcode"))
+        jobIdTemp = IIf(dt.Rows(0).Item("idjobcode") = 0, 0, dt.Rows(0).Item("idjobcode"))
 
         AstGroupCode.SelectedValue = dt.Rows(0).Item("AstGroupCode")
         idOrderType.SelectedValue = dt.Rows(0).Item("idOrderType")
@@ -174,7 +174,7 @@ Partial Friend Class frmSalaryOrder
         ''''''---------------------------
 
         ''''-----------------------
-        cond = "  CostCode = " & CostCode.Text
+        cond = "  CostCode = " & IIf(CostCode.Text = "", 0, CostCode.Text)
         PIdC = [UseX]("P_vwCostCenter", cond, Nothing, "", 0)
         If PIdC.Rows.Count > 0 Then
             CostDesc.Text = PIdC.Rows(0).Item("CostDesc")
@@ -222,7 +222,7 @@ Partial Friend Class frmSalaryOrder
         End If
 
         msg = "آيا مي خواهيد حذف شود؟"
-        msgStyle = MsgBoxStyle.OkOnly
+        msgStyle = MsgBoxStyle.YesNo
         '-----------------------------
         If Message.Msg(msg, msgStyle) <> vbYes Then Exit Sub
         '-----------------------------
@@ -232,6 +232,7 @@ Partial Friend Class frmSalaryOrder
 
         If RetVal < 0 Then
             MsgBox("ERROR insert into SalaryOrderArchive")
+            Exit Sub
 
         End If
 
