@@ -132,6 +132,10 @@ Ending:
         DevTools.QueryErrors(False)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Timer1.Enabled = False
+        calcmes.Visible = False
+        Shape1.Visible = False
+        Label2.Visible = False
+        m_save.Enabled = True
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
