@@ -21,8 +21,9 @@ Module PP_Public
     Public BaseKind As BaseKindType
 
     Public Function IsKabiseh(ByRef YearNo As Short) As Boolean
-        If YearNo < 1375 Then YearNo = YearNo + 1
-        If (YearNo - 1375) Mod 4 = 0 Then
+        Dim Y As Short = YearNo
+        If Y < 1375 Then Y = Y + 1
+        If (Y - 1375) Mod 4 = 0 Then
             IsKabiseh = True
         Else
             IsKabiseh = False
