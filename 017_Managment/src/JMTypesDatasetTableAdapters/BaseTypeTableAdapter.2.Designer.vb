@@ -80,7 +80,7 @@ Namespace JMTypesDatasetTableAdapters
                 "emLable, TypeGroupsDesc, ProdInfoFlag, TypeGroupBaseRetrieve, CopyTo, DCaption1, "& _ 
                 "DCaption2, DCaption3, DCaption4, DCaption5, DCaption6, DCaption7, DCaption8, DCapt"& _ 
                 "ion9, DCaption10, CompleteAmountUpdateFlag, OK1, OK2, OK3, OK4, OK5, BaseAddRedFl"& _ 
-                "ag, GoodCodeEditFlag, BaseGoodCodeEditFlag, ItemDesc5 FROM BaseType "
+                "ag, GoodCodeEditFlag, BaseGoodCodeEditFlag, ItemDesc5 FROM BaseType WHERE (TypeNo = @TypeNo)"
             Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MainClasCode", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "MainClasCode", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TypeNo", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "TypeNo", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
