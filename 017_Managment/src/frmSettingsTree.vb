@@ -54,7 +54,7 @@ Friend Class frmSettingsTree
 	Private Sub tmrTree_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmrTree.Tick
 		Dim objNode As System.Windows.Forms.TreeNode
 
-		For Each objNode In settingTree.Nodes
+		For Each objNode In AllNodes(settingTree.Nodes)
 			System.Diagnostics.Debug.WriteLine(objNode.Tag)
 			Dim nullCheckResult As Object = JMPUB.Tools.NullCheck(objNode.Parent, objNode.Tag)
 
@@ -72,6 +72,15 @@ Friend Class frmSettingsTree
 		Next objNode
 
 	End Sub
+
+	Private Function AllNodes(ByVal nodes As System.Windows.Forms.TreeNodeCollection) As System.Collections.Generic.List(Of System.Windows.Forms.TreeNode)
+		Dim result As New System.Collections.Generic.List(Of System.Windows.Forms.TreeNode)
+		For Each n As System.Windows.Forms.TreeNode In nodes
+			result.Add(n)
+			result.AddRange(AllNodes(n.Nodes))
+		Next
+		Return result
+	End Function
 
 	Sub LoadSettings()
 
@@ -98,7 +107,7 @@ Friend Class frmSettingsTree
 				If row("depth") = 1 Then
 					settingTree.SelectedNode = GetNode(Trim(selectedNode.Name))
 					settingTree.Nodes.Add(row("nodeKey"), row("settingDesc") + " : " + CStr(row("key1")), 11)
-					settingTree.Nodes(rowCounter).Tag = "-1"
+					settingTree.Nodes(settingTree.Nodes.Count - 1).Tag = "-1"
 				Else
 					imgIndex = 0
 
