@@ -207,7 +207,6 @@ Partial Class frmInvVerify_Ins2
         Dim Filename As String
         Dim myC1FlexGrid As C1FlexGridClassic
         Filename = ""
-        On Error Resume Next
         With dlg
             .Filter = "Excel files (*.xlsx)|*.xlsx"
             .Title = "ذخیره فایل اکسل"
@@ -236,6 +235,7 @@ Partial Class frmInvVerify_Ins2
             ' IncludeFixedCells writes the header row to the file. ImpExcel relies on this and
             ' starts reading at row 1.
             CType(myC1FlexGrid, C1FlexGridBase).SaveExcel(Filename, FileFlags.IncludeFixedCells Or FileFlags.OpenXml)
+            myC1FlexGrid.Dispose()
         End If
         dlg.Dispose()
         Exit Sub
@@ -318,24 +318,24 @@ L0:
             ' header row and the not-found result.
             FoundRow = Me.fgList.FindRow(myC1Grid.TextMatrix(r, clTagNo), 0, clTagNo)
 
-            If FoundRow > 0 And Me.fgList.Row <> (Me.fgList.Rows - 1) Then
+            If FoundRow > 0 Then
 
                 ' Only count cells whose back color is PaleGreen are taken from the file, and only
                 ' when the value differs from the grid.
-                If CType(Me.fgList.Cell(CellPropertySettings.flexcpBackColor, r, clFirstAmount), Color) = Color.PaleGreen And Me.fgList.Item(FoundRow, clFirstAmount) <> myC1Grid.Item(FoundRow, clFirstAmount) Then
-                    Me.fgList.Item(FoundRow, clFirstAmount) = myC1Grid.Item(FoundRow, clFirstAmount)
+                If CType(Me.fgList.Cell(CellPropertySettings.flexcpBackColor, FoundRow, clFirstAmount), Color) = Color.PaleGreen And Me.fgList.Item(FoundRow, clFirstAmount) <> myC1Grid.Item(r, clFirstAmount) Then
+                    Me.fgList.Item(FoundRow, clFirstAmount) = myC1Grid.Item(r, clFirstAmount)
                     ' Runs the same handler as a manual edit so that dependent values are
                     ' recalculated for the imported count.
-                    Me.fgList_AfterEdit(Me.fgList, New RowColEventArgs(r, clFirstAmount))
+                    Me.fgList_AfterEdit(Me.fgList, New RowColEventArgs(FoundRow, clFirstAmount))
                 End If
-                If CType(Me.fgList.Cell(CellPropertySettings.flexcpBackColor, r, clSecondAmount), Color) = Color.PaleGreen And Me.fgList.Item(FoundRow, clSecondAmount) <> myC1Grid.Item(FoundRow, clSecondAmount) Then
-                    Me.fgList.Item(FoundRow, clSecondAmount) = myC1Grid.Item(FoundRow, clSecondAmount)
-                    Me.fgList_AfterEdit(Me.fgList, New RowColEventArgs(r, clSecondAmount))
+                If CType(Me.fgList.Cell(CellPropertySettings.flexcpBackColor, FoundRow, clSecondAmount), Color) = Color.PaleGreen And Me.fgList.Item(FoundRow, clSecondAmount) <> myC1Grid.Item(r, clSecondAmount) Then
+                    Me.fgList.Item(FoundRow, clSecondAmount) = myC1Grid.Item(r, clSecondAmount)
+                    Me.fgList_AfterEdit(Me.fgList, New RowColEventArgs(FoundRow, clSecondAmount))
                 End If
 
-                If CType(Me.fgList.Cell(CellPropertySettings.flexcpBackColor, r, clThirdAmount), Color) = Color.PaleGreen And Me.fgList.Item(FoundRow, clThirdAmount) <> myC1Grid.Item(FoundRow, clThirdAmount) Then
-                    Me.fgList.Item(FoundRow, clThirdAmount) = myC1Grid.Item(FoundRow, clThirdAmount)
-                    Me.fgList_AfterEdit(Me.fgList, New RowColEventArgs(r, clThirdAmount))
+                If CType(Me.fgList.Cell(CellPropertySettings.flexcpBackColor, FoundRow, clThirdAmount), Color) = Color.PaleGreen And Me.fgList.Item(FoundRow, clThirdAmount) <> myC1Grid.Item(r, clThirdAmount) Then
+                    Me.fgList.Item(FoundRow, clThirdAmount) = myC1Grid.Item(r, clThirdAmount)
+                    Me.fgList_AfterEdit(Me.fgList, New RowColEventArgs(FoundRow, clThirdAmount))
                 End If
 
             End If
@@ -346,6 +346,8 @@ L0:
 
 L0:
         Dim i As Integer
+        Me.fgList.Redraw = RedrawSettings.flexRDDirect
+        If myC1Grid IsNot Nothing Then myC1Grid.Dispose()
         If CheckAdoErr(Err, i, False) Then
         ElseIf CheckVBErr(i) Then
         Else
