@@ -20,7 +20,7 @@ Friend Class frmDetSpecSearch
 
         For i As Short = 1 To fgCriteria.Cols - 1
 
-            If IsDBNull(adcGoodCat.Current("SpecDesc" & CStr(i))) = True Or adcGoodCat.Current("SpecDesc" & CStr(i)) = False Then
+            If IsDBNull(adcGoodCat.Current("SpecDesc" & CStr(i))) = True OrElse adcGoodCat.Current("SpecDesc" & CStr(i)) = False Then
                 fgCriteria.ColHidden(i) = True
                 ' Spec column i of the criteria grid maps to column i + 3 of the result grid, so
                 ' spec 1 shows in result column 4.
