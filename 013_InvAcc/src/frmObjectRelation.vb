@@ -708,7 +708,7 @@ errHand:
     Private Sub ExpExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpExcel.Click
         Dim oSaveFileDialog As New SaveFileDialog
         Dim SaveTitle As String = ""
-        ' Any error while saving, such as a locked file, ends the export without a message.
+        ' An error while saving, such as a locked file, is shown once the export ends.
         On Error Resume Next
         oSaveFileDialog.Filter = "Excel files (*.xls)|*.xls"
         oSaveFileDialog.Title = "ذخیره فایل اکسل"
@@ -720,11 +720,13 @@ errHand:
             SaveTitle = oSaveFileDialog.FileName
             ' Only the grid matching DetailFlag is exported. IncludeFixedCells keeps the header
             ' row in the file.
+            Err.Clear()
             If Not DetailFlag Then
                 flxHeader.SaveExcel(SaveTitle, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
             Else
                 flxDetail.SaveExcel(SaveTitle, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
             End If
+            If Err.Number <> 0 Then MsgBox(Err.Description)
         End If
         oSaveFileDialog.Dispose()
     End Sub
