@@ -57,14 +57,12 @@ Friend Class frmGoodGrpEdit
         End If
 
 
-        ' The duplicate check runs only for a new group, because in edit mode the group's own row
-        ' would match its unchanged code.
-        If State_ <> ST_Edit Then
-            ObjXTb = UseX("GoodGroup", "GCode=" & GCode.Text)
-            If ObjXTb.Rows.Count > 0 Then
-                Msg("اين كد قبلا تعريف شده است.كد ديگري را انتخاب كنيد")
-                Exit Function
-            End If
+        ' In edit mode the group's own row is left out of the duplicate check, as it would match
+        ' its unchanged code.
+        ObjXTb = UseX("GoodGroup", "GCode=" & GCode.Text & IIf(State_ = ST_Edit, " And GId<>" & Mid(cNode_.Name, 2), ""))
+        If ObjXTb.Rows.Count > 0 Then
+            Msg("اين كد قبلا تعريف شده است.كد ديگري را انتخاب كنيد")
+            Exit Function
         End If
 
         GCode_Valid = True
