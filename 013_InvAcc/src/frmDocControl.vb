@@ -919,6 +919,7 @@ ErrHandler:
         dlgSave.RestoreDirectory = True
         If dlgSave.ShowDialog() = DialogResult.OK Then
             FileToOpen = dlgSave.FileName
+            On Error GoTo ErrHandler
             Me.flxDocControl.SaveExcel(FileToOpen, C1.Win.C1FlexGrid.FileFlags.AsDisplayed Or C1.Win.C1FlexGrid.FileFlags.OpenXml)
         End If
         dlgSave.Dispose()
