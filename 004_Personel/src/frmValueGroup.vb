@@ -234,7 +234,7 @@ err_:
         Dim saveFileDialog As SaveFileDialog = New SaveFileDialog()
         Dim SaveStr As String = ""
 
-        ' From here failures in the dialog or the export are skipped without a message.
+        ' From here failures in the dialog are skipped without a message.
         On Error Resume Next
         saveFileDialog.Filter = "Excel files (*.xlsx)|*.xlsx"
         saveFileDialog.Title = "ذخیره فایل اکسل"
@@ -245,6 +245,7 @@ err_:
 
         If (saveFileDialog.ShowDialog() = DialogResult.OK) Then
             SaveStr = saveFileDialog.FileName
+            On Error GoTo err_
             Me.fgList.SaveExcel(SaveStr, FileFlags.OpenXml + FileFlags.IncludeFixedCells)
         End If
 
