@@ -607,6 +607,7 @@ RollBackLabel:
         SaveFileDialog1.RestoreDirectory = True
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             fileName = SaveFileDialog1.FileName
+            On Error GoTo HErr
             FlexDetail.SaveExcel(fileName, 1 + 128)
         End If
         SaveFileDialog1.Dispose()
