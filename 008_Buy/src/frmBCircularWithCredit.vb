@@ -950,6 +950,7 @@ termerr:
     If SaveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
       fileName = SaveFileDialog.FileName()
       ' The export includes the fixed header row and is written as OpenXml.
+      On Error GoTo termerr
       FlexDetail.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells Or C1.Win.C1FlexGrid.FileFlags.OpenXml)
     End If
     SaveFileDialog.Dispose()
