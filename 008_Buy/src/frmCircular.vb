@@ -689,6 +689,7 @@ ErrHand:
         If ob.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             PathStr = ob.FileName
             ' IncludeFixedCells writes the header row into the sheet as well.
+            On Error GoTo ErrHand
             FlexDetail.SaveExcel(PathStr, C1.Win.C1FlexGrid.FileFlags.OpenXml Or C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
         End If
         ob.Dispose()
