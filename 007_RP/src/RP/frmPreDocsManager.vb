@@ -161,10 +161,11 @@ L0:
             FileName = saveFileDiag.FileName
             Me.Cursor = Cursors.WaitCursor
             viewGrid.Grid.Redraw = False
+            Err.Clear()
             viewGrid.Grid.SaveExcel(FileName, FileFlags.AsDisplayed Or FileFlags.NoFreezing)
             viewGrid.Grid.Redraw = True
             Me.Cursor = Cursors.Default
-            MsgBox("انتقال انجام شد")
+            If Err.Number <> 0 Then MsgBox(Err.Description) Else MsgBox("انتقال انجام شد")
 
         End If
         saveFileDiag.Dispose()
