@@ -5,7 +5,7 @@ Imports Xunit
 ' 013_InvAcc goods import and the return delivery as frmMain's ribbon opens them.
 Public Class InvAccJobs3Tests
     ' Answers the open-file dialog that Act shows with File.
-    Private Shared Function Opening(ByVal Act As Action, ByVal Dlg As FileDialog, ByVal File As String) As List(Of String)
+    Friend Shared Function Opening(ByVal Act As Action, ByVal Dlg As FileDialog, ByVal File As String) As List(Of String)
         Return Dialogs.Answering(Of Form)(Act, Sub(D)
                                                    CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = File
                                                    CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()

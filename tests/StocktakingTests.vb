@@ -135,6 +135,26 @@ Public Class StocktakingTests
                  End Sub)
     End Sub
 
+    ' Counts loaded from a sheet (its rows as wide as the grid's, in another order) go to their own tags: tag 2 6 of 7, tag 1 4 of 5.
+    <Fact>
+    Public Sub CountsLoadedFromASheetGoToTheirTags()
+        Seed(True, True)
+        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "Stocktaking-counts.xlsx")
+        OnScreen("ورود اطلاعات انبارگرداني",
+                 Sub(F)
+                     Dim C = CType(F, frmInvVerify_Ins2)
+                     C.cmbInvCode.SelectedValue = CShort(74)
+                     C.Month_Renamed.SelectedIndex = 11
+                     C.ToggleSwitch1.IsOn = True
+                     C.Command1.PerformClick()
+                     Dim X As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic With {.FixedRows = 0, .FixedCols = 0, .Rows = 3, .Cols = 21}
+                     X(1, 1) = "2" : X(1, 8) = "6" : X(1, 20) = "" : X(2, 1) = "1" : X(2, 8) = "4" : X(2, 20) = ""
+                     X.SaveExcel(Sheet)
+                     InvAccJobs3Tests.Opening(Sub() C.ImpExcel.PerformClick(), C.OpenFileDialogExcel, Sheet)
+                     Assert.Equal({"ST1 4 -1", "ST2 6 -1"}, {1, 2}.Select(Function(R) C.fgList.TextMatrix(R, 2) & " " & C.fgList.TextMatrix(R, 8) & " " & C.fgList.TextMatrix(R, 11)))
+                 End Sub)
+    End Sub
+
     ' All tags of the warehouse and month are deleted once the user confirms.
     <Fact>
     Public Sub MonthsTagsAreDeleted()
