@@ -186,12 +186,14 @@ Public Class StocktakingTests
                  End Sub)
     End Sub
 
-    ' The month's tags load with the stock of the vouchers up to their date; a tag typed in is found and its count taken.
+    ' The month's tags load with the stock of the vouchers up to their date (a receipt after it left out); a tag typed in is found and its count taken.
     <Fact>
     Public Sub SingleTagIsFoundForItsCount()
         Seed(True, True)
         Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate) Values (1, N'" & Year & "', 74, 97402, 101, " & DateConvert.DtoN("1405/12/01") & ")" &
-                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97402, N'ST2', 6 From GoodRecDlvH Where InvCode = 74"))
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97402, N'ST2', 6 From GoodRecDlvH Where InvCode = 74" &
+                                     " Insert Into GoodRecDlvH (RDType, FinancYear, InvCode, RDNo, TypeNo, RDDate) Values (1, N'" & Year & "', 74, 97403, 101, " & DateConvert.DtoN("1405/12/25") & ")" &
+                                     " Insert Into GoodRecDlv (idRD, RDType, FinancYear, InvCode, RDNo, GoodCode, Amount) Select idRD, 1, FinancYear, 74, 97403, N'ST2', 3 From GoodRecDlvH Where InvCode = 74 And RDNo = 97403"))
         OnScreen("ورود اطلاعات انبارگرداني-تك ركورد",
                  Sub(F)
                      Dim S = CType(F, frmInvVerify_Ins_single)
