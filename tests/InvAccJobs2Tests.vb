@@ -94,7 +94,7 @@ Public Class InvAccJobs2Tests
         Assert.Equal("ابزار|قطعات يدكي", String.Join("|", SQLLib.SelectX("Select GName From GoodGroup Where GCode In (N'931', N'932') And PGId Is Null And CatType = 1 Order By GCode").Rows.Cast(Of DataRow).Select(Function(R) R(0))))
         SQLLib.ExecuteX("Delete From GoodGroup Where GCode In (N'931', N'932')")
     End Sub
-    ' The detail-group tree from the ribbon: two groups added under its root (one first without a name), one renamed, each shown in the tree once.
+    ' The detail-group tree from the ribbon: two groups added under its root (one first without a name, one first with the other's code), one renamed, each shown in the tree once.
     <Fact>
     Public Sub DetailGroupsAddedAndRenamedAreShownOnceUnderTheTreesRoot()
         Ui.Run(AddressOf TestDb.LoggedIn)
@@ -108,8 +108,10 @@ Public Class InvAccJobs2Tests
                       End Sub)
         Edits.Enqueue(Sub(E)
                           Assert.Equal("ساختار گروه", E.txtParent.Text)
-                          E.groupCode.Text = "932"
+                          E.groupCode.Text = "931"
                           E.groupName.Text = "نمايندگان"
+                          Pressed(E.cmdOk)
+                          E.groupCode.Text = "932"
                           Pressed(E.cmdOk)
                       End Sub)
         Edits.Enqueue(Sub(E)
@@ -134,7 +136,7 @@ Public Class InvAccJobs2Tests
                                                                               WhenActive(E, Sub() Act(E), Sub(Ex) Failed = Ex)
                                                                           End Sub)
             If Failed IsNot Nothing Then Throw Failed
-            Assert.Equal({"شرح وارد نشده"}, Shown)
+            Assert.Equal({"شرح وارد نشده", "اين كد قبلا تعريف شده است.كد ديگري را انتخاب كنيد"}, Shown)
             Assert.Equal({"گروه مشتريان 118", "ويزيتورها 153", "پيمانكاران 931", "نمايندگان فروش 932"}, Texts(Root))
             Assert.Equal(1, T.TreeView1.Nodes.Count)
         End Sub)
