@@ -82,7 +82,7 @@ Friend Class frmReportviewRaw
         Me.viewGrid.AutoSize(1, Me.viewGrid.Cols - 1, True, 20)
 
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        Me.txtMessageShow.Visible = False
+        Me.txtMessageShow.Visible = (Me.rsQuerySource.Count = 0)
         ' Modal, so outcall returns only after the user closes the window.
         Me.ShowDialog()
         Exit Sub
@@ -117,6 +117,7 @@ SQLErr:
         If (so.ShowDialog() = DialogResult.OK) Then
             sfile = so.FileName
             viewGrid.WriteXml(sfile)
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
         End If
         so.Dispose()
         Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -139,7 +140,6 @@ SQLErr:
         Dim ErrCnt As Integer
         Dim so As New SaveFileDialog
         Dim sfile As String = ""
-        On Error Resume Next
         so.Filter = "Excel files (*.xlsx)|*.xlsx"
         so.Title = "ذخیره فایل اکسل"
         so.DefaultExt = "xlsx"
