@@ -103,7 +103,7 @@ Friend Class frmreportview
         End If
         System.Windows.Forms.Application.DoEvents()
         Cursor = Cursors.Default
-        txtMessageShow.Visible = False
+        txtMessageShow.Visible = (SData.Rows.Count = 0)
         ChartControl1.AutoBindingSettingsEnabled = True
 
         '**** Chart Part*********************
@@ -145,9 +145,9 @@ HNDL:
             ' data.
             field.Area = PivotArea.FilterArea
 
-            ' Any value-type column gets the n0 format, including dates and booleans. n0 means
+            ' Value-type columns other than dates and booleans get the n0 format. n0 means
             ' grouped thousands and no decimals, so 1234.56 shows as 1,235 with comma separators.
-            If TabCol.DataType.IsValueType Then
+            If TabCol.DataType.IsValueType AndAlso TabCol.DataType IsNot GetType(Date) AndAlso TabCol.DataType IsNot GetType(Boolean) Then
                 ' DefaultDecimalFormat is Shared, so this changes the default for every pivot
                 ' field in the process, not only this grid.
                 DevExpress.XtraPivotGrid.PivotGridField.DefaultDecimalFormat.FormatType = DevExpress.Utils.FormatType.Numeric
@@ -191,18 +191,19 @@ HNDL:
                 Dim pcl1 As New PrintableComponentLink
                 Dim pcl2 As New PrintableComponentLink
                 pcl1.Component = ChartControl1
+                RemoveHandler pageBreakLink.CreateDetailArea, AddressOf pageBreakLink_CreateDetailArea
                 AddHandler pageBreakLink.CreateDetailArea, AddressOf pageBreakLink_CreateDetailArea
                 pcl2.Component = Me.viewGrid
                 ' The order is grid, page break, then chart. The page-break link starts a new page
                 ' so the chart never shares a page with the grid.
                 compositeLnk.Links.AddRange(New Object() {pcl2, pageBreakLink, pcl1})
-                compositeLnk.CreateDocument(printingSystem1)
 
                 '' تنظیمات صفحه
                 compositeLnk.Margins.Left = 5
                 compositeLnk.Margins.Right = 5
                 compositeLnk.PaperKind = System.Drawing.Printing.PaperKind.A3
                 compositeLnk.Landscape = True
+                compositeLnk.CreateDocument(printingSystem1)
 
                 Try
                     Select Case exportFormat
@@ -306,7 +307,8 @@ HNDL:
         Dim FileName As String
         Dim dlg As New SaveFileDialog
 
-        ' From here any failure, including a bad layout write, is silently skipped.
+        ' From here any failure moves on to the next statement; a failed layout write is reported
+        ' from Err after the write.
         On Error Resume Next
         dlg.Filter = filter
         dlg.Title = title
@@ -320,8 +322,10 @@ HNDL:
                 Dim SaveCursor As Cursor = Cursor.Current
                 Cursor.Current = Cursors.WaitCursor
 
+                Err.Clear()
                 viewGrid.SaveLayoutToXml(FileName, DevExpress.Utils.OptionsLayoutBase.FullLayout)
                 Cursor.Current = SaveCursor
+                If Err.Number <> 0 Then MsgBox(Err.Description)
             End If
 
             dlg.Dispose()
@@ -349,8 +353,20 @@ HNDL:
             If FileName <> "" Then
                 Dim SaveCursor As Cursor = Cursor.Current
                 Cursor.Current = Cursors.WaitCursor
-
+                Dim oldLayout As New System.IO.MemoryStream()
+                viewGrid.SaveLayoutToStream(oldLayout, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+                ' The file's fields replace the current ones; an unreadable file puts these back.
+                viewGrid.Fields.Clear()
+                Err.Clear()
                 viewGrid.RestoreLayoutFromXml(FileName, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+                If Err.Number <> 0 Then
+                    Dim loadError As String = Err.Description
+                    viewGrid.Fields.Clear()
+                    oldLayout.Seek(0, System.IO.SeekOrigin.Begin)
+                    viewGrid.RestoreLayoutFromStream(oldLayout, DevExpress.Utils.OptionsLayoutBase.FullLayout)
+                    MsgBox(loadError)
+                End If
+                oldLayout.Dispose()
                 Cursor.Current = SaveCursor
             End If
 
@@ -460,9 +476,6 @@ HNDL:
         SaveTo("XML Document", "XML Documents|*.xml", "XML")
     End Sub
     Private Sub TlspLoadFile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TlspLoadFile.Click
-        ' Fields are cleared before the dialog opens, so cancelling leaves the grid with no
-        ' fields.
-        viewGrid.Fields.Clear()
         LoadTo("XML Document", "XML Documents|*.xml", "XML")
     End Sub
     Private Sub TlspDataSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TlspDataSave.Click, MnuSave.Click
