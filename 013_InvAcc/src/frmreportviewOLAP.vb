@@ -93,7 +93,7 @@ Friend Class frmreportviewOLAP
 
         System.Windows.Forms.Application.DoEvents()
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        txtMessageShow.Visible = False
+        txtMessageShow.Visible = (SData.Rows.Count = 0)
         Me.ShowDialog()
         Exit Sub
 
