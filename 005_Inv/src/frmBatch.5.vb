@@ -392,15 +392,16 @@ Partial Friend Class frmBatch
                 Dim gridLink As New PrintableComponentLink()
                 ' Links render in array order, so the page break from pageBreakLink comes after
                 ' the grid.
+                RemoveHandler pageBreakLink.CreateDetailArea, AddressOf pageBreakLink_CreateDetailArea
                 AddHandler pageBreakLink.CreateDetailArea, AddressOf pageBreakLink_CreateDetailArea
 
                 gridLink.Component = MGrid
                 composite.Links.AddRange(New Object() {gridLink, pageBreakLink})
-                composite.CreateDocument(printingSystem1)
                 composite.Margins.Left = 0
                 composite.Margins.Right = 0
                 composite.PaperKind = System.Drawing.Printing.PaperKind.A4
                 composite.Landscape = True
+                composite.CreateDocument(printingSystem1)
                 Try
 
                     Select Case exportFormat
