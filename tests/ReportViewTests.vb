@@ -82,6 +82,26 @@ Public Class ReportViewTests
                End Sub)
     End Sub
 
+    ' A procedure report run with no parameter row ticked calls the procedure bare; its view opens, noting that no rows came.
+    <Fact>
+    Public Sub ViewOfAProcedureWithNoParameterTickedOpens()
+        Ui.Run(Sub()
+                   SQLLib.ExecuteX("Insert Into Z_Report (reportId, reportName, path, viewName, viewClass) Values (503990, N'كاركنان', N'\..\Indiv\', N'P_spPersonel_All', 3)")
+                   Dim G As New frmReportGenerator
+                   G.outcall(503990, False, "كاركنان")
+                   Try
+                       Dialogs.Answering(Of Errdlg)(Sub() G.viewButton.PerformClick(), Sub(D) D.Close())
+                       Dim V As frmreportview = Application.OpenForms.OfType(Of frmreportview).Single
+                       Dim Query = V.txtQuery.Text, NoData = V.txtMessageShow.Visible
+                       V.Close()
+                       Assert.Equal("P_spPersonel_All ", Query)
+                       Assert.True(NoData)
+                   Finally
+                       G.Close()
+                   End Try
+               End Sub)
+    End Sub
+
     ' A unit typed as parameter keeps only the good counted in it.
     <Fact>
     Public Sub RawViewGridShowsTheRowsOfTheTypedUnit()
