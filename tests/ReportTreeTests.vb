@@ -58,7 +58,7 @@ Public Class ReportTreeTests
         Return Texts
     End Function
 
-    ' Design: the view's further column comes into the field grid, gets a caption, type and operator in the grid's editors, and is saved as a filter.
+    ' Design: the view's further column comes into the field grid, gets a caption, type and operator in the grid's editors, and is saved as a filter, with the special view form chosen.
     <Fact>
     Public Sub DesignAddsAViewColumnAsAFilterField()
         Ui.Run(Sub()
@@ -77,10 +77,12 @@ Public Class ReportTreeTests
                     D.fgList.Editor.Text = E.Item2
                     D.fgList.FinishEditing(False)
                 Next
+                D.cmbSpecialForm.SelectedIndex = 1
                 Assert.Equal({"آيا مطمئن هستيد؟", ".ثبت انجام شد"}, SayingYes(Sub() D.cmdSave.PerformClick()))
                 Dim T As DataTable = SQLLib.SelectX("Select fieldName, persianName, typeId, defaultOperatorId, fieldClass From Z_ReportField Where reportId = 503931 Order By sequence")
                 Assert.Equal({"reportId|شماره گزارش|1|1|1", "systemId|سيستم|1|1|1"}, T.Rows.Cast(Of DataRow).Select(Function(R) String.Join("|", R.ItemArray)).ToArray())
                 Assert.Equal("سيستم", TestDb.Scalar("Select persianName From Z_ReportFieldName Where fieldName = N'systemId'"))
+                Assert.Equal("frmFact", TestDb.Scalar("Select SpecialViewForm From Z_Report Where reportId = 503931"))
                 D.Close()
             Finally
                 F.Close()
