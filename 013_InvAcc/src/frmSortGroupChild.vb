@@ -9,6 +9,7 @@ Friend Class frmSortGroupChild
     Dim colock(5) As Boolean
     Private Sub cmdShow_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdShow.Click
 
+        If fgList.Row < 1 Then Exit Sub
         ' Column 1 holds the group id. A new form of this type reads Send_ParentId in its Load, so
         ' it must be set before Show.
         Send_ParentId = Val(fgList.TextMatrix(fgList.Row, 1))
@@ -20,6 +21,7 @@ Friend Class frmSortGroupChild
     End Sub
     Private Sub cmdShow_Rep_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdShow_Rep.Click
 
+        If fgList.Row < 1 Then Exit Sub
         Send_GroupId = Val(fgList.TextMatrix(fgList.Row, 1))
         Dim frm As New InvAcc.frmSortGroupChild2
         If fgList.Row <> 0 Then
