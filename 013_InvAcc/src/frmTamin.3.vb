@@ -61,12 +61,11 @@ Partial Public Class frmTamin
                 If Not IsDBNull(dt.Rows(0)("TempDocNo")) Then
                     If Msg("برای ماه فوق اطلاعات بازپرداخت موجود است وسند مالی بر اساس آن موجود است برای جایگزین شدن مطمئن هستید؟ ", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         trn = MyCn.BeginTransaction  'Start A New Trans.
-                        If Not IsNumeric(TxtDoc.Text) Then GoTo CmdSAveErr
+                        If Not IsNumeric(dt.Rows(0)("TempDocNo")) Then GoTo CmdSAveErr
 
-                        Stml = String.Format("dbo.A_spDeleteDoc @FinancYear = '{0}'  , @TempDocNo = {1}", txtFinancyear.Text.Replace("'", "''"), TxtDoc.Text)
+                        Stml = String.Format("dbo.A_spDeleteDoc @FinancYear = '{0}'  , @TempDocNo = {1}", txtFinancyear.Text.Replace("'", "''"), dt.Rows(0)("TempDocNo"))
                         RetVal = ExecuteX(Stml, False, 200, False, False, ErrNo + 1, trn)
                         If RetVal < -1 Then GoTo CmdSAveErr
-                        trn.Commit()
                     Else
                         Exit Sub
                     End If
@@ -77,15 +76,13 @@ Partial Public Class frmTamin
         Cursor = Cursors.WaitCursor
         MGrid.Enabled = False
         SplitMain.Enabled = False
-        trn = MyCn.BeginTransaction  'Start A New Trans.
+        If trn Is Nothing Then trn = MyCn.BeginTransaction  'Start A New Trans.
 
         Stml = String.Format("DeLete FROM dbo.B_BuzPardakht WHERE FinancYear='{0}' and Month = {1} AND GID ={2}", txtFinancyear.Text.Replace("'", "''"), CMbMonth.SelectedIndex + 1, CmbCompany.SelectedValue)
         RetVal = ExecuteX(Stml, False, 200, False, False, ErrNo + 1, trn)
         If RetVal < -1 Then GoTo CmdSAveErr
-        trn.Commit()
 
         For R = 0 To GV.RowCount - 1
-            trn = MyCn.BeginTransaction  'Start A New Trans.
 
             Stml = String.Format("INSERT INTO dbo.B_BuzPardakht (GId,FinancYear, Month, GoodCode, 
                                                                    SaleAmount,JAmount,AwardStatus, BuyFee, SaleFee, SalePrice, 
@@ -107,19 +104,19 @@ Partial Public Class frmTamin
                                                            Val(NullCheck(GV.GetRowCellValue(R, "BuyFee"), 0)), _
                                                             Val(NullCheck(GV.GetRowCellValue(R, "SaleFee"), 0)), _
                                                              NullCheck(GV.GetRowCellValue(R, "SalePrice"), 0), _
-                                                            GV.GetRowCellValue(R, "TakhEzaAmount"), _
+                                                            NullCheck(GV.GetRowCellValue(R, "TakhEzaAmount"), 0), _
                                                            Replace(CStr(NullCheck(GV.GetRowCellDisplayText(R, "PriceTakhType"), "نوع تخفیف ")), "'", "''"), _
-                                                            GV.GetRowCellValue(R, "TakhPrice"), _
-                                                            GV.GetRowCellValue(R, "MoshPer"), _
+                                                            NullCheck(GV.GetRowCellValue(R, "TakhPrice"), 0), _
+                                                            NullCheck(GV.GetRowCellValue(R, "MoshPer"), 0), _
                                                            Replace(CStr(NullCheck(GV.GetRowCellDisplayText(R, "PriceMoshType"), "نوع قیمت")), "'", "''"), _
-                                                          GV.GetRowCellValue(R, "MoshPrice"), _
-                                                            GV.GetRowCellValue(R, "GhabelPrice"), _
-                                                             GV.GetRowCellValue(R, "CreditDays"), _
-                                                           GV.GetRowCellValue(R, "CreditDaysSale"), _
-                                                            GV.GetRowCellValue(R, "BarzPrice"), _
-                                                            GV.GetRowCellValue(R, "JPrice"), _
-                                                            GV.GetRowCellValue(R, "EstemhalPrice"), _
-                                                             GV.GetRowCellValue(R, "SaleAmountNo"), _
+                                                          NullCheck(GV.GetRowCellValue(R, "MoshPrice"), 0), _
+                                                            NullCheck(GV.GetRowCellValue(R, "GhabelPrice"), 0), _
+                                                             NullCheck(GV.GetRowCellValue(R, "CreditDays"), 0), _
+                                                           NullCheck(GV.GetRowCellValue(R, "CreditDaysSale"), 0), _
+                                                            NullCheck(GV.GetRowCellValue(R, "BarzPrice"), 0), _
+                                                            NullCheck(GV.GetRowCellValue(R, "JPrice"), 0), _
+                                                            NullCheck(GV.GetRowCellValue(R, "EstemhalPrice"), 0), _
+                                                             NullCheck(GV.GetRowCellValue(R, "SaleAmountNo"), 0), _
                                                              NullCheck(GV.GetRowCellValue(R, "SalePriceNo"), 0), _
                                                              NullCheck(GV.GetRowCellValue(R, "JAmountNo"), 0), _
                                                              NullCheck(GV.GetRowCellValue(R, "JPriceNo"), 0), _
@@ -128,8 +125,8 @@ Partial Public Class frmTamin
                                                              TxtFdate.Text.Replace("'", "''"), TxtTdate.Text.Replace("'", "''"))
             RetVal = ExecuteX(Stml, False, 200, False, False, ErrNo + 1, trn)
             If RetVal < -1 Then GoTo CmdSAveErr
-            trn.Commit()
         Next
+        trn.Commit()
 
         Msg(".ثبت انجام شد")
         Cursor = Cursors.Default
@@ -177,7 +174,11 @@ CmdSAveErr:
     Private Sub GV_CustomSummaryCalculate(ByVal sender As System.Object, ByVal e As DevExpress.Data.CustomSummaryEventArgs) Handles GV.CustomSummaryCalculate
         Dim item As DevExpress.XtraGrid.GridSummaryItem = CType(e.Item, DevExpress.XtraGrid.GridSummaryItem)
         If item.FieldName = "CreditDays" Then
-            e.TotalValue = Math.Round(GV.Columns("EstemhalPrice").SummaryItem.SummaryValue / GV.Columns("SalePrice").SummaryItem.SummaryValue, 0)
+            If NullCheck(GV.Columns("SalePrice").SummaryItem.SummaryValue, 0) <> 0 Then
+                e.TotalValue = Math.Round(GV.Columns("EstemhalPrice").SummaryItem.SummaryValue / GV.Columns("SalePrice").SummaryItem.SummaryValue, 0)
+            Else
+                e.TotalValue = 0
+            End If
         End If
     End Sub
 
@@ -187,8 +188,6 @@ CmdSAveErr:
 
         Dim saveFileDialog As New SaveFileDialog
         Dim fileName = ""
-
-        On Error Resume Next
 
         saveFileDialog.Filter = "Excel files (*.xlsx)|*.xlsx"
         saveFileDialog.Title = "ذخیره فایل اکسل"
@@ -225,8 +224,6 @@ CmdSaveErr:
         Dim saveFileDialog As New SaveFileDialog
         Dim fileName = ""
 
-        On Error Resume Next
-
         saveFileDialog.Filter = "Excel files (*.Docx)|*.Docx"
         saveFileDialog.Title = "ذخیره فایل ورد"
         saveFileDialog.DefaultExt = "Docx"
@@ -235,9 +232,9 @@ CmdSaveErr:
         saveFileDialog.RestoreDirectory = True
         If saveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             fileName = saveFileDialog.FileName
-            Dim options As New DevExpress.XtraPrinting.DocxDocumentOptions()
-            options.Title = "بازپرداخت شرکت  " & CmbCompany.Text & " سال " & txtFinancyear.Text & " ماه " & CMbMonth.Text
-            GV.ExportToDocx(fileName)
+            Dim options As New DevExpress.XtraPrinting.DocxExportOptions()
+            options.DocumentOptions.Title = "بازپرداخت شرکت  " & CmbCompany.Text & " سال " & txtFinancyear.Text & " ماه " & CMbMonth.Text
+            GV.ExportToDocx(fileName, options)
         End If
         saveFileDialog.Dispose()
         Exit Sub
