@@ -61,9 +61,7 @@ Partial Public Class frmTamin
                     If GV.GetRowCellValue(i, "TakhEzaAmount") > 0 And GV.GetRowCellValue(i, "TakhEzaAmount") < 100 Then
                         GV.SetRowCellValue(i, "TakhPrice", NullCheck(((GV.GetRowCellValue(i, "TakhEzaAmount") / 100) * GV.GetRowCellValue(i, "SaleAmount")) * GV.GetRowCellValue(i, "BuyFee"), 0))
                     ElseIf GV.GetRowCellValue(i, "TakhEzaAmount") > 100 Then
-                        ' The buy side deducts from the stored SalePrice, while the sale side
-                        ' recomputes SaleAmount * SaleFee.
-                        GV.SetRowCellValue(i, "TakhPrice", NullCheck(GV.GetRowCellValue(i, "SalePrice") - GV.GetRowCellValue(i, "TakhEzaAmount"), 0))
+                        GV.SetRowCellValue(i, "TakhPrice", NullCheck(GV.GetRowCellValue(i, "SaleAmount") * GV.GetRowCellValue(i, "BuyFee") - GV.GetRowCellValue(i, "TakhEzaAmount"), 0))
                     End If
 
                 Else
@@ -122,9 +120,6 @@ Partial Public Class frmTamin
         Dim Cmd As String
         Dim DT As DataTable
         Dim f As String = ""
-        ' From here on, a failing statement is skipped and the next one runs; it does not jump to
-        ' Err_Handler.
-        On Error Resume Next
 
 
         ' Single quotes in the year are doubled for the SQL literal. SelectedIndex 0 maps to month
@@ -142,6 +137,7 @@ Partial Public Class frmTamin
         Else
 
             Call Msg("برای ماه فوق اطلاعات آرشیو  بازپرداخت موجود نیست  ", MsgBoxStyle.OkOnly)
+            SFD.Dispose()
             Exit Sub
         End If
 
