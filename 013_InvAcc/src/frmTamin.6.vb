@@ -40,14 +40,14 @@ Partial Public Class frmTamin
         'ÊÎÝید'
         If GV.GetRowCellValue(e.RowHandle, "PriceTakhType").ToString.Contains("خر") Then
             ' Zero clears the discount. 1 to 100 divides the gross by the value, so 1000 / 20
-            ' gives 50. Above 100, the value is subtracted from SalePrice. A negative value
+            ' gives 50. Above 100, the value is subtracted from the gross. A negative value
             ' matches no branch, so TakhPrice keeps its old value.
             If GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount") = 0 Then
                 GV.SetRowCellValue(e.RowHandle, "TakhPrice", 0)
             ElseIf GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount") > 0 And GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount") <= 100 Then
                 GV.SetRowCellValue(e.RowHandle, "TakhPrice", JMPUB.Tools.NullCheck((((GV.GetRowCellValue(e.RowHandle, "SaleAmount") * GV.GetRowCellValue(e.RowHandle, "BuyFee")) / GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount"))), (0)))
             ElseIf GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount") > 100 Then
-                GV.SetRowCellValue(e.RowHandle, "TakhPrice", JMPUB.Tools.NullCheck(((GV.GetRowCellValue(e.RowHandle, "SalePrice") - GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount"))), (0)))
+                GV.SetRowCellValue(e.RowHandle, "TakhPrice", JMPUB.Tools.NullCheck(((GV.GetRowCellValue(e.RowHandle, "SaleAmount") * GV.GetRowCellValue(e.RowHandle, "BuyFee")) - GV.GetRowCellValue(e.RowHandle, "TakhEzaAmount")), (0)))
             End If
         Else
             ' Same ranges as above, but priced with SaleFee instead of BuyFee.
