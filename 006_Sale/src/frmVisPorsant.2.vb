@@ -276,9 +276,7 @@ Partial Public Class frmVisPorsant
                     MsgRes = Message.Msg(Msg, MsgBoxStyle.YesNo)
                     If MsgRes = MsgBoxResult.Yes Then
                         TTrans = Pub1.MyCn.BeginTransaction
-                        ' The document number comes from TxtDoc, not from the TempDocNo value just
-                        ' read from the stored rows.
-                        Strsql = String.Format("dbo.A_spDeleteDoc @FinancYear = '{0}'  , @TempDocNo = {1}", SqlText(txtFinancyear.Text), SqlNumber(TxtDoc.Text))
+                        Strsql = String.Format("dbo.A_spDeleteDoc @FinancYear = '{0}'  , @TempDocNo = {1}", SqlText(txtFinancyear.Text), SqlValue(tbl.Rows(0).Item("TempDocNo")))
                         Rstr = SQLLib.ExecuteX(Strsql, False, 200, False, False, MyError + 1, TTrans)
                         ' Only results below -1 count as failure; -1 and higher are taken as
                         ' success.
