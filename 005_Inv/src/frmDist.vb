@@ -445,7 +445,6 @@ RollBackTrn:
         Dim saveFileDialog1 As New SaveFileDialog()
         Dim Selectfilepath As String = "", xlsx As XlsxExportOptions
 
-        On Error Resume Next
         saveFileDialog1.Filter = "Excel files (*.xlsx)|*.xlsx"
 
         saveFileDialog1.Title = "ذخیره فایل اکسل"
