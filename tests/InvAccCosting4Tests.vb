@@ -127,7 +127,7 @@ Public Class InvAccCosting4Tests
     End Sub
 
     ' Product 9744-1's bill takes 2 of 9744-2 (received at 40): its material share 60 differs from the 80 computed; ticked (space key) and
-    ' corrected, its entered share is 80 and the list shows no difference.
+    ' corrected, its entered share is 80 and the list shows no difference; so again with the select-all box.
     <Fact>
     Public Sub MaterialShareOfAProductIsCorrectedFromItsBill()
         Ui.Run(Sub()
@@ -146,6 +146,12 @@ Public Class InvAccCosting4Tests
                        G.Select(Row(), 1)
                        Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Space))
                        Assert.True(F.cmdCalc.Enabled)
+                       InvAccCostingTests.SayingYes(Sub() F.cmdCalc.PerformClick())
+                       Assert.Equal({"80", "0"}, {G.TextMatrix(Row(), 4), G.TextMatrix(Row(), 6)})
+                       ' SQL: the share set back to the seed's 60
+                       SQLLib.ExecuteX("Update INA_StandardFee Set MatShare = 60 Where GoodCode = N'9744-1'")
+                       F.cmdRefresh.PerformClick()
+                       F.chkCheckedAll.CheckState = CheckState.Checked
                        InvAccCostingTests.SayingYes(Sub() F.cmdCalc.PerformClick())
                        Assert.Equal({"80", "0"}, {G.TextMatrix(Row(), 4), G.TextMatrix(Row(), 6)})
                    End Sub)
