@@ -103,7 +103,8 @@ Public Class InvAccCosting5Tests
         End Try
     End Sub
     ' Consignment supplier 9753 (a group under 416) had 4 of 9753-1 delivered in Azar, last received at 100: saving without the fee type is refused;
-    ' the month's draft at the buying fee without award is 400, with 10% tax and levy 40, payable 440, and is saved for the month.
+    ' the month's draft at the buying fee without award is 400, with 10% tax and levy 40, payable 440, and is saved for the month; drafted
+    ' again at its sale fee 150, its price 600 stays at that fee when its line is edited.
     <Fact>
     Public Sub SupplierRepaymentOfTheMonthIsDraftedAndSaved()
         Dim GId As Integer
@@ -113,7 +114,7 @@ Public Class InvAccCosting5Tests
                                    " Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9753, N'تامين كننده بازپرداخت', 1)" &
                                    " Insert Into GoodGroup (GName, PGId, Capacity) Values (N'تامين كننده بازپرداخت', 416, 9753)")
                    GId = CInt(TestDb.Scalar("Select GID From GoodGroup Where Capacity = 9753"))
-                   SQLLib.ExecuteX("Update Good Set GID = " & GId & " Where CatCode = 9753")
+                   SQLLib.ExecuteX("Update Good Set GID = " & GId & ", SaleFee = 150 Where CatCode = 9753")
                End Sub)
         Try
             InvAccCostingTests.FromRibbon(Of frmTamin)("بازپرداخت مبلغ تامین کنندگان",
@@ -128,6 +129,12 @@ Public Class InvAccCosting5Tests
                            Assert.Equal(1, F.GV.RowCount)
                            Assert.Equal({"9753-1", "4", "100", "400", "40", "440", "قطعی"}, {"GoodCode", "SaleAmount", "BuyFee", "SalePrice", "TaxPrice", "GhabelPrice", "BuyStatusName"}.Select(Function(C) CStr(F.GV.GetRowCellValue(0, C))).ToArray())
                            Assert.Contains(".ثبت انجام شد", InvAccCostingTests.SayingYes(Sub() F.cmdSave.PerformClick()))
+                           F.Controls.Find("CmbFeeType", True).OfType(Of ComboBox).Single.SelectedIndex = 1
+                           Dialogs.Answering(Sub() F.CmdRet.PerformClick())
+                           F.GV.FocusedRowHandle = 0
+                           F.GV.SetRowCellValue(0, "CreditDays", 30)
+                           F.GV.UpdateCurrentRow()
+                           Assert.Equal("600", CStr(F.GV.GetRowCellValue(0, "SalePrice")))
                        End Sub)
             Assert.Equal("9753-1/4/440/1405/09/01", String.Join("/", SQLLib.SelectX("Select GoodCode, SaleAmount, GhabelPrice, FromDate From B_BuzPardakht Where FinancYear = N'1405' And Month = 9 And GId = " & GId).Rows(0).ItemArray))
         Finally
