@@ -306,7 +306,8 @@ Public Class InvAccCostingTests
             Ui.Run(Sub() SQLLib.ExecuteX("I_spBLDGRDlvFinDel N'1405', 1 Delete From GoodStock Where FinancYear = N'1406' Delete From GoodRDType Where RecDlvType In (106, 206) Delete From A_FinancYearInf Where FinancYear = N'1406'"))
         End Try
     End Sub
-    ' A warehouse voucher's counter account and description are corrected on the voucher screen and saved; the stock line's account stays locked.
+    ' A warehouse voucher's counter account and description are corrected on the voucher screen and saved; the stock line's account stays locked,
+    ' and a copied receipt number pasted (Ctrl+V) over the counter account is refused as no account.
     <Fact>
     Public Sub WarehouseVoucherAccountIsCorrected()
         Ui.Run(Sub() Seed(9715, 97141))
@@ -334,6 +335,12 @@ Public Class InvAccCostingTests
                            Assert.True(G.StartEditing(Counter, 3))
                            G.EditText = "اصلاح شده"
                            Assert.True(G.FinishEditing())
+                           G.Select(Counter, 8)
+                           Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.ControlKey))
+                           Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.C))
+                           G.Select(Counter, 1)
+                           Assert.Equal({" معين مورد نظر تعريف نشده است---97141"}, Dialogs.Answering(Sub() Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.V))).ToArray())
+                           Members.Invoke(G, "OnKeyUp", New KeyEventArgs(Keys.ControlKey))
                            Assert.Empty(Dialogs.Answering(Sub() F.cmdAction(2).PerformClick()))
                        End Sub)
             Assert.Equal("11101:1200/0 61101:0/1200", Voucher(97141))
