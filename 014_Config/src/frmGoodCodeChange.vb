@@ -19,7 +19,7 @@ Friend Class frmGoodCodeChange
         MyTrans = MyCn.BeginTransaction
         ' Single quotes are doubled so a code containing an apostrophe stays inside its SQL string
         ' literal.
-        StrQ = "dbo.CodeChange '" & Trim(Replace(txtOldGoodCode.Text, "'", "''")) & "' , '" & Trim(Replace(txtNewGoodCode.Text, "'", "''") & "',2")
+        StrQ = "dbo.CodeChange '" & Trim(Replace(txtOldGoodCode.Text, "'", "''")) & "' , '" & Trim(Replace(txtNewGoodCode.Text, "'", "''")) & "',2"
         ExRes = SQLLib.ExecuteX(StrQ, False, 0, False, True, 0, MyTrans)
         ' Only a non-negative result commits; a negative one goes to ExitHere, which rolls back
         ' and reports the query errors.
