@@ -226,25 +226,25 @@ Canerr:
             Me.saldesc(8).Text = " : " + salDescTable.Rows(0).Item("saldesc8")
             ' Items 1 to 8 are always shown. Items 9 to 12 are hidden together with their input
             ' box when their description is blank.
-            If Trim(salDescTable.Rows(0).Item("saldesc9")) <> "" Then
+            If Trim(salDescTable.Rows(0).Item("saldesc9").ToString) <> "" Then
                 Me.saldesc(9).Text = " : " + salDescTable.Rows(0).Item("saldesc9")
             Else
                 Me.saldesc(9).Visible = False
                 Me.Sal9.Visible = False
             End If
-            If Trim(salDescTable.Rows(0).Item("saldesc10")) <> "" Then
+            If Trim(salDescTable.Rows(0).Item("saldesc10").ToString) <> "" Then
                 Me.saldesc(10).Text = " : " + salDescTable.Rows(0).Item("saldesc10")
             Else
                 Me.saldesc(10).Visible = False
                 Me.Sal10.Visible = False
             End If
-            If Trim(salDescTable.Rows(0).Item("saldesc11")) <> "" Then
+            If Trim(salDescTable.Rows(0).Item("saldesc11").ToString) <> "" Then
                 Me.saldesc(11).Text = " : " + salDescTable.Rows(0).Item("saldesc11")
             Else
                 Me.saldesc(11).Visible = False
                 Me.Sal11.Visible = False
             End If
-            If Trim(salDescTable.Rows(0).Item("saldesc12")) <> "" Then
+            If Trim(salDescTable.Rows(0).Item("saldesc12").ToString) <> "" Then
                 Me.saldesc(12).Text = " : " + salDescTable.Rows(0).Item("saldesc12")
             Else
                 Me.saldesc(12).Visible = False
