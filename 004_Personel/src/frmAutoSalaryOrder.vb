@@ -55,18 +55,18 @@ Friend Class frmAutoSalaryOrder
 
         Dim Sal As DataTable = JMPUB.SQLLib.UseX("P_SalDesc", "", Nothing, "", 0, 200, False, 3600)
         If Sal.Rows.Count > 0 Then '-- Desc SalExp
-            If Trim(Sal.Rows(0)("saldesc1")) <> "" Then saldesc(1).Text = Sal.Rows(0)("saldesc1") Else saldesc(1).Visible = False : salExp(1).Visible = False
-            If Trim(Sal.Rows(0)("saldesc2")) <> "" Then saldesc(2).Text = Sal.Rows(0)("saldesc2") Else saldesc(2).Visible = False : salExp(2).Visible = False
-            If Trim(Sal.Rows(0)("saldesc3")) <> "" Then saldesc(3).Text = Sal.Rows(0)("saldesc3") Else saldesc(3).Visible = False : salExp(3).Visible = False
-            If Trim(Sal.Rows(0)("saldesc4")) <> "" Then saldesc(4).Text = Sal.Rows(0)("saldesc4") Else saldesc(4).Visible = False : salExp(4).Visible = False
-            If Trim(Sal.Rows(0)("saldesc5")) <> "" Then saldesc(5).Text = Sal.Rows(0)("saldesc5") Else saldesc(5).Visible = False : salExp(5).Visible = False
-            If Trim(Sal.Rows(0)("saldesc6")) <> "" Then saldesc(6).Text = Sal.Rows(0)("saldesc6") Else saldesc(6).Visible = False : salExp(6).Visible = False
-            If Trim(Sal.Rows(0)("saldesc7")) <> "" Then saldesc(7).Text = Sal.Rows(0)("saldesc7") Else saldesc(7).Visible = False : salExp(7).Visible = False
-            If Trim(Sal.Rows(0)("saldesc8")) <> "" Then saldesc(8).Text = Sal.Rows(0)("saldesc8") Else saldesc(8).Visible = False : salExp(8).Visible = False
-            If Trim(Sal.Rows(0)("saldesc9")) <> "" Then saldesc(9).Text = Sal.Rows(0)("saldesc9") Else saldesc(9).Visible = False : salExp(9).Visible = False
-            If Trim(Sal.Rows(0)("saldesc10")) <> "" Then saldesc(10).Text = Sal.Rows(0)("saldesc10") Else saldesc(10).Visible = False : salExp(10).Visible = False
-            If Trim(Sal.Rows(0)("saldesc11")) <> "" Then saldesc(11).Text = Sal.Rows(0)("saldesc11") Else saldesc(11).Visible = False : salExp(11).Visible = False
-            If Trim(Sal.Rows(0)("saldesc12")) <> "" Then saldesc(12).Text = Sal.Rows(0)("saldesc12") Else saldesc(12).Visible = False : salExp(12).Visible = False
+            If Trim(Sal.Rows(0)("saldesc1").ToString) <> "" Then saldesc(1).Text = Sal.Rows(0)("saldesc1") Else saldesc(1).Visible = False : salExp(1).Visible = False
+            If Trim(Sal.Rows(0)("saldesc2").ToString) <> "" Then saldesc(2).Text = Sal.Rows(0)("saldesc2") Else saldesc(2).Visible = False : salExp(2).Visible = False
+            If Trim(Sal.Rows(0)("saldesc3").ToString) <> "" Then saldesc(3).Text = Sal.Rows(0)("saldesc3") Else saldesc(3).Visible = False : salExp(3).Visible = False
+            If Trim(Sal.Rows(0)("saldesc4").ToString) <> "" Then saldesc(4).Text = Sal.Rows(0)("saldesc4") Else saldesc(4).Visible = False : salExp(4).Visible = False
+            If Trim(Sal.Rows(0)("saldesc5").ToString) <> "" Then saldesc(5).Text = Sal.Rows(0)("saldesc5") Else saldesc(5).Visible = False : salExp(5).Visible = False
+            If Trim(Sal.Rows(0)("saldesc6").ToString) <> "" Then saldesc(6).Text = Sal.Rows(0)("saldesc6") Else saldesc(6).Visible = False : salExp(6).Visible = False
+            If Trim(Sal.Rows(0)("saldesc7").ToString) <> "" Then saldesc(7).Text = Sal.Rows(0)("saldesc7") Else saldesc(7).Visible = False : salExp(7).Visible = False
+            If Trim(Sal.Rows(0)("saldesc8").ToString) <> "" Then saldesc(8).Text = Sal.Rows(0)("saldesc8") Else saldesc(8).Visible = False : salExp(8).Visible = False
+            If Trim(Sal.Rows(0)("saldesc9").ToString) <> "" Then saldesc(9).Text = Sal.Rows(0)("saldesc9") Else saldesc(9).Visible = False : salExp(9).Visible = False
+            If Trim(Sal.Rows(0)("saldesc10").ToString) <> "" Then saldesc(10).Text = Sal.Rows(0)("saldesc10") Else saldesc(10).Visible = False : salExp(10).Visible = False
+            If Trim(Sal.Rows(0)("saldesc11").ToString) <> "" Then saldesc(11).Text = Sal.Rows(0)("saldesc11") Else saldesc(11).Visible = False : salExp(11).Visible = False
+            If Trim(Sal.Rows(0)("saldesc12").ToString) <> "" Then saldesc(12).Text = Sal.Rows(0)("saldesc12") Else saldesc(12).Visible = False : salExp(12).Visible = False
         End If
 
         dtcOrderTypeSource.DataSource = JMPUB.SQLLib.UseX("P_Base", " BaseType = 2 ", Nothing, "", 0, 200, False, 3600)
