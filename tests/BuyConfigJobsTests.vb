@@ -188,7 +188,14 @@ Public Class BuyConfigJobsTests
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
         End Sub)
         Assert.Equal("1 1", Rows("Select SysCode, UserTypeCode From Z_Usersys Where UserCode = " & Code))
-        ' The user's code is taken by RightsTests when it runs later.
-        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode = " & Code & " Delete From Z_Users Where UserCode = " & Code))
+        ' The user's code is taken by RightsTests when it runs later: the user is deleted on the list (the Delete key on its row) and saved.
+        Ui.Run(Sub() SQLLib.ExecuteX("Delete From Z_Usersys Where UserCode = " & Code))
+        AssetJobsTests.Screen("پيكربندي", "معرفي  كاربران", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "fgList")
+            G.Row = Enumerable.Range(1, G.Rows - 1).Single(Function(R) G.TextMatrix(R, 1) = Code)
+            Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+            Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
+        End Sub)
+        Assert.Equal("", Rows("Select UserCode From Z_Users Where UserCode = " & Code))
     End Sub
 End Class
