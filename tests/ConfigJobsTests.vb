@@ -85,7 +85,7 @@ Public Class ConfigJobsTests
         Assert.Equal("9 1500 45 3 سند شركت", Kept())
         AssetJobsTests.Screen("پيكربندي", "اطلاعات ثابت سیستمی", Sub(F) Assert.Equal("45", AssetJobsTests.Box(Of Control)(F, "txtShareDays").Text))
     End Sub
-    ' The payroll constants typed on their screen are saved; an empty box saves nothing.
+    ' The payroll constants typed on their screen (the weekly motto in the box beside its label) are saved; an empty box saves nothing.
     <Fact>
     Public Sub PayrollConstantsAreSavedAndAnEmptyBoxIsRefused()
         Ui.Run(AddressOf TestDb.LoggedIn)
@@ -98,7 +98,9 @@ Public Class ConfigJobsTests
             Assert.Equal(Before, Kept())
             AssetJobsTests.Box(Of Control)(F, "CYear").Text = "1405"
             AssetJobsTests.Box(Of Control)(F, "CoeNight").Text = "0.35"
-            AssetJobsTests.Box(Of Control)(F, "motto").Text = "كار و تلاش"
+            Dim Motto = AssetJobsTests.Box(Of Control)(F, "motto"), P = CType(Motto.Parent, TableLayoutPanel)
+            Assert.Equal("شعار هفته", P.GetControlFromPosition(P.GetColumn(Motto) - 1, P.GetRow(Motto)).Text)
+            Motto.Text = "كار و تلاش"
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdUpdate")))
         End Sub)
         Assert.Equal("1405 1.4 0.35 كار و تلاش", Kept())
