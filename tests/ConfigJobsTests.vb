@@ -374,6 +374,13 @@ Public Class ConfigJobsTests
             IO.File.Delete(File)
         End Try
     End Sub
+    ' The current fiscal year's partition: its filegroup, function and scheme (both partitions on the year's filegroup) are made.
+    <Fact>
+    Public Sub FiscalYearPartitionIsMade()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        AssetJobsTests.Screen("پيكربندي", "ايجاد پارتيشن سال مالي", Sub(F) Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "Cmdok"))))
+        Assert.Equal("1", BuyConfigJobsTests.Rows("Select Count(*) From sys.partition_schemes"))
+    End Sub
     ' A user type added has each warehouse/branch listed, not allowed, and so has a warehouse added after it (on معرفي شعبه /انبار); both ticked
     ' for it on the list are saved, and its user then logs in with them.
     <Fact>
