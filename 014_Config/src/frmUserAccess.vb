@@ -162,9 +162,9 @@ Friend Class frmUserAccess
 		Dim SqlLev As Short = 1
 		Dim sqlQry As String
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-		FirstChange = True
 		Dim MyTrans As SqlClient.SqlTransaction
 		MyTrans = JMPUB.Pub1.MyCn.BeginTransaction
+		FirstChange = True
 
 		'  *** Prepare Sql Statements
 		With flxAccess
