@@ -101,8 +101,8 @@ Friend Class frmUserTypeGoodCategoryAllow
 
 		MyErr = 1
 		With flxList
-			Corrupted = True
 			MyTrans = MyCn.BeginTransaction
+			Corrupted = True
 			For rowCounter = 1 To .Rows - 1
 				' A blank clOldExists cell means the row is not stored yet and gets an insert;
 				' otherwise it is updated by its SysCode, UserTypeCode and CatCode key.
