@@ -96,9 +96,9 @@ Friend Class frmEditBuyCost2
                     ' The month is stored as the combo's SelectedIndex. Item 0 is blank, so the
                     ' first month is 1.
                     Sql = Sql & Str(Me.cmbMoonth.SelectedIndex) & " and Yeeaar = " & Str(Val(Me.txtFinancyear.Text))
-                    Update_Tran = True
 
                     Trans = Pub1.MyCn.BeginTransaction
+                    Update_Tran = True
                     nResult = SQLLib.ExecuteX(Sql, False, 200, False, True, Index + 1, Trans)
 
                     If nResult < 0 Then GoTo L1
@@ -124,8 +124,8 @@ Friend Class frmEditBuyCost2
                     Sql = Sql & 0 & " , " & 0 & " , "
                     Sql = Sql & 0 & " , " & 0 & " , " & 0 & " ) "
 
-                    Update_Tran = True
                     Trans = Pub1.MyCn.BeginTransaction
+                    Update_Tran = True
 
                     nResult = SQLLib.ExecuteX(Sql, False, 200, False, True, Index + 1, Trans)
 
@@ -392,8 +392,8 @@ L1:
         Sql = Sql & " and Moonth = " & Str(Me.cmbMoonth.SelectedIndex)
         Sql = Sql & " and Yeeaar = " & Str(Val(Me.txtFinancyear.Text))
 
-        Delete_Tran = True
         Trans = Pub1.MyCn.BeginTransaction
+        Delete_Tran = True
         nResult = SQLLib.ExecuteX(Sql, False, 200, False, True, Index + 1, Trans)
 
         If nResult < 0 Then GoTo L1
