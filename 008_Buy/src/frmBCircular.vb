@@ -159,9 +159,9 @@ Class frmBCircular
         End If
 
         Dim mAId As String = txtAId.Text
-        FlagSave = True
         FlexDetail.FinishEditing()
         Dim sTrans = MyCn.BeginTransaction
+        FlagSave = True
         Select Case CallType_
             Case enmCircular.GoodAward
                 If mAId = "جدید" Then
