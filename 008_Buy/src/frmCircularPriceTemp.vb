@@ -631,9 +631,9 @@ MyRollbackHandler:
         Dim MyTrans As SqlTransaction
 
         PId = txtPId.Text
-        OpenTransaction = True
         FlexDetail.FinishEditing()
         MyTrans = MyCn.BeginTransaction()
+        OpenTransaction = True
 
         LastPriceTypH = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeH WITH (UPDLOCK, HOLDLOCK) ", MyTrans)
         If IsDBNull(LastPriceTypH.Rows.Item(0).Item("PId")) Then
