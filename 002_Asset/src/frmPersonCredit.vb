@@ -174,8 +174,8 @@ Friend Class frmPersonCredit
         Dim sSql As String
         Me.Cursor = Cursors.WaitCursor
 
-        Dim TransStarted As Boolean = True
         Dim Trans As System.Data.SqlClient.SqlTransaction = MyCn.BeginTransaction()
+        Dim TransStarted As Boolean = True
 
         With flxCredit
             For i = 1 To .Rows - 1
