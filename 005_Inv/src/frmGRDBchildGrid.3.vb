@@ -134,8 +134,8 @@ Partial Friend Class frmGRDBchildGrid
             End If
         End If
         ' Marks the transaction as open, so the L1 block rolls it back once.
-        IsRollbacked = True
         trns = pub1.MyCn.BeginTransaction
+        IsRollbacked = True
 
         ' In state 5 the existing request is deleted and saved again inside the same transaction,
         ' so both steps commit or roll back together.
