@@ -154,10 +154,10 @@ Friend Class frmCircularPrice
             MsgBox("بخش نامه فوق موجود نیست")
             Exit Sub
         End If
-        CheckFlag = True
         FlexDetail.FinishEditing()
         ' -------------------------
         CmdSave = Pub1.MyCn.BeginTransaction
+        CheckFlag = True
         '************************************************************************************************************************
         If criteria = "جدید" Then
             TmpTbl = SQLLib.SelectX("Select Max(PId) As PId From GoodPriceTypeH WITH (UPDLOCK, HOLDLOCK) ", CmdSave, "", True, 0, 200, False, False, 3600)
