@@ -319,10 +319,10 @@ Friend Class frmBCircularWithCredit
     Dim counter As Integer
     Dim fdt As DataTable
     Dim Args() As Object
-    TrSave = True
     FlexDetail.FinishEditing()
     Dim trnew As SqlTransaction
     trnew = MyCn.BeginTransaction
+    TrSave = True
     Select Case CallType_
       Case enmCircular.BGoodAward
         If Pid = "جدید" Then
