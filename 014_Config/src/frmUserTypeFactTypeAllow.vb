@@ -78,6 +78,9 @@ Friend Class frmUserTypeFactTypeAllow
             tr.Commit()
             ' Cleared after commit so a later error cannot roll back a committed transaction.
             needTrans = False
+            For i = 1 To .Rows - 1
+                If Trim(.get_TextMatrix(i, clRecordExists)) = "" Then .set_TextMatrix(i, clRecordExists, "1")
+            Next i
             MsgBox("ثبت با موفقيت انجام شد")
         End With
         
