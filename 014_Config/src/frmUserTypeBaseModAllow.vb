@@ -137,6 +137,9 @@ Friend Class frmUserTypeBaseModAllow
             ' This is cleared after the commit so the handler below never rolls back a committed
             ' transaction.
             InsOk = False
+            For RowN = 1 To .Rows - 1
+                If Trim(.get_TextMatrix(RowN, 0)) = "" Then .set_TextMatrix(RowN, 0, "1")
+            Next
             MsgBox("ثبت با موفقيت انجام شد")
 
         End With
