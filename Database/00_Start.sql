@@ -42,7 +42,7 @@ CREATE TABLE Z_UserType (
 GO
 CREATE VIEW Z_vwUserType
 AS
-SELECT UserTypeCode, UserTypeDesc, SysCode FROM Z_UserType
+SELECT UserTypeCode, UserTypeDesc, SysCode, 1 AS fromdb FROM Z_UserType
 GO
 CREATE TABLE Z_Usersys (
     SysCode smallint NOT NULL,
