@@ -232,8 +232,8 @@ Public Class ConfigJobsTests
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodStock Where GoodCode = N'9142' Delete From Good Where GoodCode = N'9142' Delete From A_AccDocItems Where FinancYear = N'1405' And TempDocNo = 9941" &
                                      " Delete From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = 9941 Delete From A_DetailAccIdent Where DetailAccCode = 7712"))
     End Sub
-    ' Three type groups added (each new row takes the next code; one without a name refused until named) and the third deleted; the receipt type 101 then given to the
-    ' second group on the access screen, and taken back.
+    ' Three type groups added (each new row takes the next code; one without a name refused until named) and the third deleted; a name changed and left with Escape
+    ' is not saved; the receipt type 101 then given to the second group on the access screen, and taken back.
     <Fact>
     Public Sub TypeGroupsAreDefinedAndGivenReceiptTypes()
         Ui.Run(Sub()
@@ -254,6 +254,9 @@ Public Class ConfigJobsTests
             Assert.Equal("1 2 3", Column(G, 0))
             G.Row = 3
             Assert.Equal({"آيا حذف گروه مذكور حذف شود؟"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "_cmdAction_2")))
+            BuyConfigJobsTests.Typed(G, 1, 1, "نقد")
+            Assert.Empty(AssetJobsTests.Shown(Sub() Members.Invoke(F, "ProcessDialogKey", Keys.Escape)))
+            Assert.True(F.IsDisposed)
         End Sub)
         Assert.Equal("1 نقدي | 2 اعتباري", BuyConfigJobsTests.Rows("Select TGCode, TGName From TypeGroups Order By TGCode"))
         AssetJobsTests.Screen("پيكربندي", "دسترسي به گروهها", Sub(F)
