@@ -434,7 +434,7 @@ Public Class ConfigJobsTests
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_UserTypeDetailClassAllow Where ClassCode = 9171 Delete From A_DetailClass Where ClassCode = 9171"))
     End Sub
     ' The base types, goods categories, invoice types and receipt types each user type may use: an item ticked for the sales system's managers
-    ' is inserted, then unticked (its row updated).
+    ' is inserted, then unticked (its row updated); each is saved twice on its screen.
     <Fact>
     Public Sub TypesAndCategoriesTickedForAUserTypeAreSavedAndUnticked()
         Ui.Run(Sub()
@@ -453,7 +453,9 @@ Public Class ConfigJobsTests
                     Dim R = Enumerable.Range(1, G.Rows - 1).Single(Function(X) G.get_TextMatrix(X, 1) = "1" AndAlso G.get_TextMatrix(X, 2) = "1" AndAlso G.get_TextMatrix(X, Col) = P(2))
                     Assert.Equal("مدير سيستم", G.get_TextMatrix(R, 3))
                     BuyConfigJobsTests.Typed(G, R, AllowCol, Allow)
-                    Assert.Equal({"ثبت با موفقيت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+                    For Each N In {1, 2}
+                        Assert.Equal({"ثبت با موفقيت انجام شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdSave")))
+                    Next
                 End Sub)
                 Assert.Equal(Allow, BuyConfigJobsTests.Rows(P(4) & " And SysCode = 1 And UserTypeCode = 1"))
             Next
