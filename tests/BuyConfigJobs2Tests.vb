@@ -34,7 +34,7 @@ Public Class BuyConfigJobs2Tests
         ' The two circulars would otherwise be in force for the sales tests that run later.
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodAward Where AId >= " & (Id - 1) & " Delete From GoodAwardH Where AId >= " & (Id - 1)))
     End Sub
-    ' A user type added to system 1's list, renamed, then deleted with the Delete key; a type code given twice is refused on leaving the row.
+    ' A user type added to system 1's list (its code then closed to typing), renamed, then deleted with the Delete key; a type code given twice is refused on leaving the row.
     <Fact>
     Public Sub UserTypeIsAddedRenamedAndDeleted()
         Ui.Run(Sub()
@@ -50,6 +50,7 @@ Public Class BuyConfigJobs2Tests
             BuyConfigJobsTests.Typed(G, R, 2, "نوع آزمون")
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
             Assert.Equal("1 91 نوع آزمون", Kept())
+            Assert.False(G.StartEditing(R, 1))
             BuyConfigJobsTests.Typed(G, R, 2, "نوع آزمون دوم")
             Assert.Equal({"ثبت شد"}, AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "CmdSave")))
             Assert.Equal("1 91 نوع آزمون دوم", Kept())
