@@ -74,7 +74,7 @@ Partial Friend Class FrmPersonelId
             Case 10 'تشویقی ها
                 If PcodeValidFlag And LoadTabFlag(7) = False Then
 
-                    ReportFGOLE("P_PerAward", fgAward, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
+                    If ReportFGOLE("P_PerAward", fgAward, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "") = False Then Exit Sub
 
                     fgDepend.ColEditMask(5) = "##/##/####"
                     fgAward.ColEditMask(3) = "##/##/####"
@@ -84,28 +84,28 @@ Partial Friend Class FrmPersonelId
                 LoadTabFlag(7) = True
             Case 9 'توانایی ها
                 If PcodeValidFlag And LoadTabFlag(8) = False Then
-                    ReportFGOLE("P_PerAbility", fgAbility, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
+                    If ReportFGOLE("P_PerAbility", fgAbility, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "") = False Then Exit Sub
                     fgAbility.Rows += 1
                 End If
                 LoadTabFlag(8) = True
             Case 8
                 'زبان ها
                 If PcodeValidFlag And LoadTabFlag(9) = False Then
-                    ReportFGOLE("P_PerLang", fgLang, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
+                    If ReportFGOLE("P_PerLang", fgLang, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "") = False Then Exit Sub
                     fgLang.Rows += 1
                 End If
                 LoadTabFlag(9) = True
             Case 7
                 'سوابق کاری
                 If PcodeValidFlag And LoadTabFlag(10) = False Then
-                    ReportFGOLE("P_PerWork", fgWork, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
+                    If ReportFGOLE("P_PerWork", fgWork, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "") = False Then Exit Sub
                     fgWork.Rows += 1
                 End If
                 LoadTabFlag(10) = True
             Case 6
                 'دوره هاي آموزشي
                 If PcodeValidFlag And LoadTabFlag(11) = False Then
-                    ReportFGOLE("P_PerTrain", fgTrain, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "")
+                    If ReportFGOLE("P_PerTrain", fgTrain, " Pcode = " & Val(Pcode.Text), False, True, False, -1, 1, Nothing, "") = False Then Exit Sub
                     fgTrain.Rows += 1
                 End If
                 LoadTabFlag(11) = True
