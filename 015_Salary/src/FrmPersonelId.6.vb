@@ -355,7 +355,7 @@ Partial Friend Class FrmPersonelId
             PcodeMove = False
             adcPcodeSource.DataSource = UseX("P_personel", "idleavecause is null", Nothing, " pcode", 0, 200, False, 3600)
             adcPcodeSource.Position = adcPcodeSource.Find("Pcode", Pcode.Text)
-            adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position) & "   Of  " & Str(adcPcodeSource.Count)
+            adcPcodeNav.Text = "       " & Str(adcPcodeSource.Position + 1) & "   Of  " & Str(adcPcodeSource.Count)
             PcodeMove = True
         Else
             Tr.Rollback()
