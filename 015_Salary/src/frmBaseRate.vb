@@ -163,7 +163,9 @@ Save_Form_Err:
 	
 	Private Sub fgList_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles fgList.KeyPressEdit
 		If e.Col = ClGroup Then
-			PrgKeyPress(AscW(e.KeyChar), KeyMode.DigitKey)
+			Dim KeyAscii As Integer = AscW(e.KeyChar)
+			PrgKeyPress(KeyAscii, KeyMode.DigitKey)
+			If KeyAscii = 0 Then e.Handled = True
 		End If
 	End Sub
 	
