@@ -781,7 +781,7 @@ Public Class SalaryJobsTests
         Assert.Equal({" 0 0"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
     End Sub
 
-    ' Insurance branches: a branch added through the branch dialog (which opens on the current branch's fields) with its account, the
+    ' Insurance branches: a branch added through the branch dialog (which opens on the current branch's fields) with its type and account, the
     ' description cleared first being refused; then deleted.
     <Fact>
     Public Sub InsuranceBranchIsAddedAndDeleted()
@@ -792,6 +792,7 @@ Public Class SalaryJobsTests
         Texts.AddRange(OnScreen("حقوق و دستمزد", "شعب بيمه", Sub(F) Texts.AddRange(Dialogs.Answering(Of Form)(Sub() Click(F, "cmdIns"), Sub(D)
                                                                                                                  Enter(D, "BranchCode", "9971")
                                                                                                                  Box(D, "AstAcccode").Text = "31201"
+                                                                                                                 CType(Box(D, "TaxType"), ComboBox).SelectedIndex = 0
                                                                                                                  Box(D, "BranchDesc").Text = ""
                                                                                                                  If Tries = 0 Then Click(D, "cmdOk")
                                                                                                                  Tries += 1
