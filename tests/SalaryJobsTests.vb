@@ -564,8 +564,9 @@ Public Class SalaryJobsTests
             Concat(Lines("Select Sum(DebtPrice) - Sum(CredPrice), Max(D.DocOpCode) From A_AccDocItems I Join A_AccDocuments D On D.FinancYear = I.FinancYear And D.TempDocNo = I.TempDocNo Where I.FinancYear = N'1405' And I.TempDocNo = " & No)).ToArray
     End Function
 
-    ' Leave balance: the hours typed on the work and leave correction screen are priced on the payout screen at the order's hourly wage,
-    ' the ticked row is stored, and its voucher (606) posts it from the leave account to the employee.
+    ' Leave balance: the hours typed on the work and leave correction screen (a code typed after them without Enter takes none of them) are
+    ' priced on the payout screen at the order's hourly wage, the ticked row is stored, and its voucher (606) posts it from the leave account to
+    ' the employee.
     <Fact>
     Public Sub LeaveBalancePayoutAndItsVoucher()
         TwoEmployees()
@@ -575,7 +576,10 @@ Public Class SalaryJobsTests
                                                                Enter(F, "Pcode", "9951")
                                                                Box(F, "txtrvac").Text = "16"
                                                                Click(F, "cmdsave")
+                                                               Box(F, "Pcode").Text = "9952"
+                                                               Click(F, "cmdsave")
                                                            End Sub)
+        Assert.Equal({"16", "0"}, Lines("Select RVac From P_Personel Where Pcode In (9951, 9952) Order By Pcode"))
         OnScreen("حقوق و دستمزد", "فرم اصلاح مانده مرخصی", Sub(F)
                                                                CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 3
                                                                Click(F, "cmdRetrieve")
