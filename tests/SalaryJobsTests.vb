@@ -731,10 +731,11 @@ Public Class SalaryJobsTests
         Assert.Equal({"9961 بانك ملت"}, Lines("Select BaseCode, BaseDesc From P_Base Where BaseType = 9 And BaseCode In (9961, 9962)"))
     End Sub
 
-    ' The base rate table: a group added with its daily wage and base pay, then its daily wage edited.
+    ' The base rate table: a group added with its daily wage and base pay (and one added with the Insert key, its daily wage left blank),
+    ' then its daily wage edited.
     <Fact>
     Public Sub BaseRateTableAddsAndEditsAGroup()
-        SQLLib.ExecuteX("Delete From P_BaseRate Where [Group] = 99")
+        SQLLib.ExecuteX("Delete From P_BaseRate Where [Group] In (98, 99)")
         Dim G As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing
         OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
                                                        G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
@@ -743,9 +744,13 @@ Public Class SalaryJobsTests
                                                        TypeCell(G, G.Rows - 1, 2, "1000000")
                                                        TypeCell(G, G.Rows - 1, 1, "30000000")
                                                        TypeCell(G, G.Rows - 1, 0, "0")
+                                                       Members.Invoke(G, "OnKeyDown", New KeyEventArgs(Keys.Insert))
+                                                       TypeCell(G, G.Rows - 1, 3, "98")
+                                                       TypeCell(G, G.Rows - 1, 1, "25000000")
                                                        Click(F, "_Command1_1")
                                                    End Sub)
         Assert.Equal({"1000000 30000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 99"))
+        Assert.Equal({" 25000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 98"))
         OnScreen("حقوق و دستمزد", "جدول نرخ پايه", Sub(F)
                                                        G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
                                                        TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 3) = "99"), 2, "1200000")
