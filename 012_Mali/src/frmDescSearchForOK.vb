@@ -83,9 +83,8 @@ Friend Class frmDescSearchForOK
 
             Case Keys.Back
                 If Len(Trim(Description.Text)) > 0 Then
-                    ' Length is measured after trimming, so with no leading spaces, trailing
-                    ' spaces go with the last character: "abc  " becomes "ab".
-                    Description.Text = Strings.Left(Description.Text, Len(Trim(Description.Text)) - 1)
+                    ' Backspace drops the last character, so "abc" becomes "ab".
+                    Description.Text = Strings.Left(Description.Text, Len(Description.Text) - 1)
                 End If
 
             Case Keys.Delete
