@@ -15,6 +15,7 @@ Friend Class frmMakeInsDisk
 
     Dim DSKpath As String
 	Dim DSWpath As String
+	Dim DskSuffix As String
 	Dim TxtLine As String
     Dim MaxWork As Double
     Dim InsRecNo As Integer
@@ -264,7 +265,7 @@ Friend Class frmMakeInsDisk
                 TBime = 0
                 Bime = 0
 
-                ' Formonth sets which month-specific file name CopyBlankDBF deletes.
+                ' Formonth names the month-specific files CopyBlankDBF makes.
                 CopyBlankDBF(True, Val(dr("Formonth")))
 
                 FillDSKKAR()
@@ -522,6 +523,7 @@ L0:         labeldelay.Visible = False
     ''' </summary>
     Public Sub CopyBlankDBF(Optional ByRef ISDelay As Boolean = False, Optional ByRef DelayMonth As Short = 0)
 
+        DskSuffix = IIf(ISDelay, Trim(Str(DelayMonth)), "00")
         DSKpath = My.Application.Info.DirectoryPath + "\DSKKAR_.dbf"
         DSWpath = My.Application.Info.DirectoryPath + "\DSKWOR_.dbf"
 
@@ -554,10 +556,10 @@ L0:         labeldelay.Visible = False
         End If
 
 
-        ' The copies are always named DSKKAR00.dbf and DSKWOR00.dbf, and any existing file with
-        ' that name is overwritten.
-        My.Computer.FileSystem.CopyFile(DSKpath, Text1.Text + IIf(Strings.Right(Text1.Text, 1) = "\", "DSKKAR00.dbf", "\DSKKAR00.dbf"), True)
-        My.Computer.FileSystem.CopyFile(DSWpath, Text1.Text + IIf(Strings.Right(Text1.Text, 1) = "\", "DSKWOR00.dbf", "\DSKWOR00.dbf"), True)
+        ' The copies are named DSKKAR00.dbf and DSKWOR00.dbf, with the month for a delayed month
+        ' (DSKKAR7.dbf), and any existing file with that name is overwritten.
+        My.Computer.FileSystem.CopyFile(DSKpath, Text1.Text + IIf(Strings.Right(Text1.Text, 1) = "\", "", "\") + "DSKKAR" + DskSuffix + ".dbf", True)
+        My.Computer.FileSystem.CopyFile(DSWpath, Text1.Text + IIf(Strings.Right(Text1.Text, 1) = "\", "", "\") + "DSKWOR" + DskSuffix + ".dbf", True)
         ' From here on, DSKpath and DSWpath hold the output folder, not the template files. The
         ' fill methods use them as the FoxPro data source, so this method must run before
         ' FillDSKKAR and FillDSKWOR. The info message also shows this folder.
@@ -614,8 +616,8 @@ L0:         labeldelay.Visible = False
         New System.Data.Common.DataColumnMapping("dsk_spouse", "dsk_spouse")})})
 
         da.SelectCommand = New System.Data.OleDb.OleDbCommand _
-          ("SELECT     dskkar00.*" & vbCrLf _
-          & "FROM         dskkar00", cnF)
+          ("SELECT     dskkar" & DskSuffix & ".*" & vbCrLf _
+          & "FROM         dskkar" & DskSuffix, cnF)
 
         ' The insert command is built from the single-table SELECT. Only rows added to dt are
         ' written when Update runs at the end.
@@ -724,8 +726,8 @@ L0:         labeldelay.Visible = False
             New System.Data.Common.DataColumnMapping("dsw_prate", "dsw_prate")})})
 
         da.SelectCommand = New System.Data.OleDb.OleDbCommand _
-          ("SELECT     Dskwor00.*" & vbCrLf _
-          & "FROM         Dskwor00", cnF)
+          ("SELECT     Dskwor" & DskSuffix & ".*" & vbCrLf _
+          & "FROM         Dskwor" & DskSuffix, cnF)
 
         da.InsertCommand = New System.Data.OleDb.OleDbCommandBuilder(da) _
                 .GetInsertCommand()
