@@ -317,13 +317,13 @@ LocalError:
             For i As Int16 = 0 To rsQ811.Columns.Count - 1
 
                 If rsQ811.Columns(i).ColumnName = "DSK_NAME" Or rsQ811.Columns(i).ColumnName = "DSK_FARM" Or rsQ811.Columns(i).ColumnName = "DSK_ADRS" Or rsQ811.Columns(i).ColumnName = "DSK_DISC" Then
-                    strLine = strLine & Win2Dos_local(Trim(dr(i)))
+                    strLine = strLine & Win2Dos_local(Trim(IIf(IsDBNull(dr(i)) = True, "", dr(i))))
                     strLine = strLine & ","
                 Else
                     If Type.GetTypeCode(rsQ811.Columns(i).DataType) = TypeCode.String And Type.GetTypeCode(rsQ811.Columns(i).DataType) = TypeCode.Char Then
                         strLine = strLine & Trim(Str(dr(i)))
                     Else
-                        strLine = strLine & Trim(dr(i))
+                        strLine = strLine & Trim(IIf(IsDBNull(dr(i)) = True, "", dr(i)))
                     End If
                     strLine = strLine & ","
                 End If
@@ -350,7 +350,7 @@ LocalError:
                     If Type.GetTypeCode(rsQ801.Columns(i).DataType) = TypeCode.String And Type.GetTypeCode(rsQ801.Columns(i).DataType) = TypeCode.Char Then
                         strLine = strLine & Trim(Str(dr(i)))
                     Else
-                        If Trim(dr(i)) <> "" Then
+                        If Not IsDBNull(dr(i)) AndAlso Trim(dr(i)) <> "" Then
                             strLine = strLine & Trim(dr(i))
                         Else
                             strLine = strLine + dr(i)
