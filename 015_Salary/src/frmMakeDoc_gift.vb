@@ -115,7 +115,7 @@ Partial Friend Class frmMakeDoc_gift
                 ' undoes both the insert and the deletion of the old voucher.
                 res_ = JMPUB.Message.Msg("سند شماره " & Str(TD) & "توليد شد.آيا ثبت شود ؟", MsgBoxStyle.YesNo)
                 If res_ <> MsgBoxResult.Yes Then
-                    mTrans.Rollback() : m2Trans = False : JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly) : Exit Sub
+                    mTrans.Rollback() : m2Trans = False : JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly) : m_Save.Enabled = True : Exit Sub
                 End If
                 mTrans.Commit() : m2Trans = False : JMPUB.Message.Msg("سند حسابداري ثبت شد", MsgBoxStyle.OkOnly)
 
@@ -126,6 +126,7 @@ Partial Friend Class frmMakeDoc_gift
             JMPUB.Message.Msg("عدم ثبت سند حسابداري ", MsgBoxStyle.OkOnly)
             Dim F As frmDocProblem = New frmDocProblem
             F.outcall(CShort(Yeeaar.Text), Moonth.SelectedIndex + 1)
+            m_Save.Enabled = True
             Exit Sub
         End If
 
@@ -139,6 +140,7 @@ Err_Renamed:
 Err_Done:
         If m2Trans Then mTrans.Rollback() : m2Trans = False
         mSql = "CmdSAve: Can't Complete The Operations!" : SQLLib.PushErr(mSql, ErrLevel) : DevTools.QueryErrors(False)
+        m_Save.Enabled = True
     End Sub
 
  
