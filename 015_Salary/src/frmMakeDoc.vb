@@ -420,6 +420,7 @@ Friend Class frmMakeDoc
                 ' other answer rolls back the whole voucher and the old-voucher delete.
                 If UF <> 6 Then
                     FuncTrans.Rollback()
+                    m_save.Enabled = True
                     Msg = "عدم ثبت سند حسابداري "
                     mybuttons = MsgBoxStyle.OkOnly
                     JMPUB.Message.Msg(Msg, mybuttons)
