@@ -120,7 +120,7 @@ Err1:
 
         Debug.Print(Err.Description & ErrNum & Err.Number)
 
-        If IsTran Then
+        If IsTran AndAlso Not MyTran Is Nothing Then
             MyTran.Rollback()
             IsTran = False
         End If
