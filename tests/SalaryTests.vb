@@ -98,6 +98,21 @@ Public Class SalaryTests
         End Try
     End Sub
 
+    ' A payslip in a cost group without debit accounts leaves the lines unbalanced and the voucher is refused; back in its group, the
+    ' voucher is issued and committed (another connection sees it).
+    <Fact>
+    Public Sub UnbalancedSalaryVoucherIsRefusedThenIssued()
+        SQLLib.ExecuteX("Update P_Fish Set AstGroupCode = 2 Where Yeeaar = 1405 And Moonth = 12 And Pcode = 9902")
+        Assert.Contains(Issue("سند حقوق", 12), Function(T) T.Contains("سند بالانس نيست"))
+        Ui.Run(Sub() Application.OpenForms.OfType(Of Form).Where(Function(F) F.GetType.Name = "frmDocProblem").ToList().ForEach(Sub(F) F.Close()))
+        SQLLib.ExecuteX("Update P_Fish Set AstGroupCode = 1 Where Yeeaar = 1405 And Moonth = 12 And Pcode = 9902")
+        Assert.Equal("سند حسابداري ثبت شد", Issue("سند حقوق", 12).Last)
+        Using Cn As New SqlClient.SqlConnection(TestDb.ConnectionString)
+            Cn.Open()
+            Assert.Equal(2, CInt(New SqlClient.SqlCommand("Select Count(*) From P_Fish Where Yeeaar = 1405 And Moonth = 12 And DocNo Is Not Null", Cn).ExecuteScalar()))
+        End Using
+    End Sub
+
     ' The voucher deletion screen, given the number it shows, deletes the month's temporary salary voucher and unlinks the payslips.
     <Fact>
     Public Sub DeletionScreenDeletesTheTemporarySalaryVoucher()
