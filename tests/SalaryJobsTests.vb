@@ -332,6 +332,7 @@ Public Class SalaryJobsTests
     ' Clicks the tree node and picks "new" from its menu; the unit dialog gets the code and description (first, if asked, none) and OK.
     Friend Shared Sub NewUnit(ByVal F As Form, ByVal Node As TreeNode, ByVal Code As String, ByVal Desc As String, ByVal Texts As List(Of String), Optional ByVal EmptyFirst As Boolean = False)
         Dim Tree = CType(Box(F, "TreeView1"), TreeView)
+        Node.EnsureVisible()
         Members.Invoke(Tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, Node.Bounds.X + 2, Node.Bounds.Y + 2, 0))
         Dim Tries = 0
         Texts.AddRange(Dialogs.Answering(Of Form)(Sub() CType(Box(F, "contextpop_gcat"), Object).Items("contextpop_new").PerformClick(),
@@ -344,18 +345,29 @@ Public Class SalaryJobsTests
                                                    End Sub))
     End Sub
 
-    ' The organisation tree opens on the company, takes a unit under it and one under that unit (a unit without description is refused).
+    ' The organisation tree opens on the company, takes a unit under it and one under that unit (a unit without description is refused),
+    ' and one more below; the first unit deleted takes all the units below it.
     <Fact>
     Public Sub OrgTreeAddsUnits()
-        SQLLib.ExecuteX("Delete From P_Chart Where DepCode In (9951, 9952)")
+        SQLLib.ExecuteX("Delete From P_Chart Where DepCode In (9951, 9952, 9953)")
         Dim Texts As New List(Of String)
         Texts.AddRange(OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F)
                                                                      Dim Tree = CType(Box(F, "TreeView1"), TreeView)
                                                                      NewUnit(F, Tree.Nodes(0), "9951", "مالي", Texts, True)
                                                                      NewUnit(F, Tree.Nodes.Find("R" & TestDb.Scalar("Select DepId From P_Chart Where DepCode = 9951").ToString, True).Single, "9952", "حسابداري", Texts)
+                                                                     NewUnit(F, Tree.Nodes.Find("R" & TestDb.Scalar("Select DepId From P_Chart Where DepCode = 9952").ToString, True).Single, "9953", "دفترداري", Texts)
                                                                  End Sub))
         Assert.Equal({"شرح وارد نشده"}, Texts.ToArray)
-        Assert.Equal({"9951 مالي ", "9952 حسابداري 9951"}, Lines("Select C.DepCode, C.DepDesc, P.DepCode From P_Chart C Left Join P_Chart P On P.DepId = C.PDepId Where C.DepCode In (9951, 9952) Order By C.DepCode"))
+        Assert.Equal({"9951 مالي ", "9952 حسابداري 9951", "9953 دفترداري 9952"}, Lines("Select C.DepCode, C.DepDesc, P.DepCode From P_Chart C Left Join P_Chart P On P.DepId = C.PDepId Where C.DepCode In (9951, 9952, 9953) Order By C.DepCode"))
+        OnScreen("حقوق و دستمزد", "ساختار سازماني", Sub(F)
+                                                      Dim Tree = CType(Box(F, "TreeView1"), TreeView)
+                                                      For Each Key In {"R0", "R" & TestDb.Scalar("Select DepId From P_Chart Where DepCode = 9951").ToString}
+                                                          Dim N = Tree.Nodes.Find(Key, True).Single
+                                                          Members.Invoke(Tree, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, N.Bounds.X + 2, N.Bounds.Y + 2, 0))
+                                                      Next
+                                                      CType(Box(F, "contextpop_gcat"), Object).Items("contextpop_del").PerformClick()
+                                                  End Sub, True)
+        Assert.Empty(Lines("Select DepCode From P_Chart Where DepCode In (9951, 9952, 9953)"))
     End Sub
 
     ' The payslip report, opened first thing, offers the payroll year and previews the month's slips of the code ranges typed.
