@@ -82,7 +82,7 @@ Namespace ralrorelDataSet1TableAdapters
                 "editItemLable, TypeGroupsDesc, ProdInfoFlag, TypeGroupBaseRetrieve, CopyTo, DCapt"& _ 
                 "ion1, DCaption2, DCaption3, DCaption4, DCaption5, DCaption6, DCaption7, DCaption8"& _ 
                 ", DCaption9, DCaption10, CompleteAmountUpdateFlag, OK1, OK2, OK3, OK4, OK5, BaseA"& _ 
-                "ddRedFlag, GoodCodeEditFlag, BaseGoodCodeEditFlag, ItemDesc5 FROM BaseType "
+                "ddRedFlag, GoodCodeEditFlag, BaseGoodCodeEditFlag, ItemDesc5 FROM BaseType WHERE (TypeNo = @TypeNo)"
             Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@MainClasCode", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "MainClasCode", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._commandCollection(2).Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@TypeNo", Global.System.Data.SqlDbType.SmallInt, 2, Global.System.Data.ParameterDirection.Input, 0, 0, "TypeNo", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
