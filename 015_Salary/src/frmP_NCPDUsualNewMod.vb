@@ -5,7 +5,7 @@ Friend Class frmP_NCPDUsualNewMod
     Dim pid, Nc, rsFish As DataTable
     Dim Cond As String
     Dim UserAcR As Pub1.typAccess
-    Dim idNC As Short
+    Dim idNC As Integer
     Dim Cstate As Short
     Dim vsfList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic
     Public PayType As Short
@@ -59,7 +59,7 @@ Friend Class frmP_NCPDUsualNewMod
     ''' Call this once per instance, before showing the form. Each call appends the twelve months
     ''' again.
     ''' </summary>
-    Sub outcall(ByRef pPDType As Short, ByVal pPDCode As String, Optional ByRef pPCode As String = "", Optional ByRef pidNC As Short = -1, Optional ByRef pVSList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing)
+    Sub outcall(ByRef pPDType As Short, ByVal pPDCode As String, Optional ByRef pPCode As String = "", Optional ByRef pidNC As Integer = -1, Optional ByRef pVSList As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic = Nothing)
         'pPDType : By this variable We find the type of Grant or deduction
         'pPDCode : By this Variable We find the code Grant or deduction
         ' (by value: frmP_NCPDUsual passes its cboNoe.SelectedValue, which a by-reference copy-back would set to the text "3", losing the selection)
@@ -120,7 +120,7 @@ Friend Class frmP_NCPDUsualNewMod
     ''' -1 means a new record. Only the branch depends on pidNC; the query uses the idNC field set
     ''' by outcall.
     ''' </summary>
-    Public Sub GetData(ByRef pidNC As Short)
+    Public Sub GetData(ByRef pidNC As Integer)
         If pidNC <> -1 Then
             Dim Nc As DataTable = UseX("P_NCPayDefUsual", "idNC = " & idNC, Nothing, "", 0, 200, False, 3600)
             Desc1.Text = IIf(IsDBNull(Nc.Rows(0).Item("Desc1")), "", Nc.Rows(0).Item("Desc1"))
