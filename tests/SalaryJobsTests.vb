@@ -892,6 +892,14 @@ Public Class SalaryJobsTests
                                                                  End Sub)
             Assert.Equal({"ثبت انجام شد"}, Texts.ToArray)
         Next
+        ' A code that is no employee, typed without Enter, is refused at save.
+        Assert.Equal({"كد پرسنلي را وارد كنيد"}, OnScreen("حقوق و دستمزد", "مزاياي غيرمستمر", Sub(F)
+                                                                                               CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 7
+                                                                                               CType(Box(F, "PayDef"), ComboBox).SelectedValue = 2
+                                                                                               Box(F, "pcode").Text = "9959"
+                                                                                               Box(F, "Amount").Text = "5000000"
+                                                                                               Click(F, "m_save")
+                                                                                           End Sub).ToArray)
         Assert.Equal({"9951 0 2 6000000"}, Lines("Select PCode, PDType, PDCode, InAmount From P_NCPayDef Where Yeeaar = 1405 And Moonth = 8"))
     End Sub
 
