@@ -209,6 +209,16 @@ Public Class SalaryJobs2Tests
                                                                      End Sub)
             Assert.Equal({"1 3 9951 5000000 50000000 1405 6"}, Lines("Select PDType, PDCode, PCode, InAmount, totAmount, CalcYear, CalcMonth From P_NCPayDefUsual Where PCode = 9951"))
             Assert.Equal("9951 5000000", Listed)
+            ' A second instalment of the same item: the one edited in the grid alone takes the new amount (saved on leaving).
+            SQLLib.ExecuteX("Insert Into P_NCPayDefUsual (PDType, PDCode, PCode, InAmount, totAmount, totPay, ActiveFlag) Select PDType, PDCode, PCode, InAmount, totAmount, totPay, ActiveFlag From P_NCPayDefUsual Where PCode = 9951")
+            OnScreen("حقوق و دستمزد", "مطالبات و ديون  پرسنل", Sub(F)
+                                                             Dim P = CType(Box(F, "VSFlexGrid1"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                             P.Row = Enumerable.Range(2, P.Rows - 2).Single(Function(I) P.get_TextMatrix(I, 1) = "9951")
+                                                             Click(F, "btnLookup")
+                                                             TypeCell(CType(Box(F, "VSflexGrid2"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic), 1, 3, "6000000")
+                                                             Click(F, "cmdExit")
+                                                         End Sub, True)
+            Assert.Equal({"5000000", "6000000"}, Lines("Select InAmount From P_NCPayDefUsual Where PCode = 9951 Order By InAmount"))
         Finally
             SQLLib.ExecuteX("Delete From P_NCPayDefUsual Where PCode In (9951, 9952)")
         End Try
