@@ -223,6 +223,19 @@ Public Class SalaryJobs2Tests
             SQLLib.ExecuteX("Delete From P_NCPayDefUsual Where PCode In (9951, 9952)")
         End Try
     End Sub
+    ' The month's leave balances (no voucher yet) are deleted all at once on their correction screen.
+    <Fact>
+    Public Sub LeaveBalancesOfAMonthAreAllDeleted()
+        TwoEmployees()
+        SQLLib.ExecuteX("Delete From P_BuyRVac Where Yeeaar = 1405 And Moonth = 10 Insert Into P_BuyRVac (Flg, Yeeaar, Moonth, Pcode, RVacAmount) Values (1, 1405, 10, 9951, 12)")
+        OnScreen("حقوق و دستمزد", "فرم اصلاح مانده مرخصی", Sub(F)
+                                                             Box(F, "txtYear").Text = "1405"
+                                                             CType(Box(F, "cbmonth"), ComboBox).SelectedIndex = 9
+                                                             Click(F, "cmdRetrieve")
+                                                             Click(F, "cmdDelAll")
+                                                         End Sub, True)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From P_BuyRVac Where Yeeaar = 1405 And Moonth = 10")))
+    End Sub
     ' Shift management: the plan of the chosen branch's staff is loaded for the days typed (their usual shift), one day's shift is changed in
     ' the grid as the shift list's pick does, and saving stores every listed day, those of a person without a usual shift (9952) with no shift name or bounds;
     ' loaded again the changed day keeps its shift.
