@@ -693,7 +693,7 @@ Public Class SalaryJobsTests
     End Sub
 
     ' Advances of a month: calculated as a percentage of the order's fixed pay for the staff who take them (a second run is refused),
-    ' one edited on the correction screen, then all taken back.
+    ' one edited on the correction screen (credited to an account without detail: its detail box shows 0), then all taken back.
     <Fact>
     Public Sub AdvanceIsCalculatedEditedAndTakenBack()
         TwoEmployees()
@@ -711,6 +711,8 @@ Public Class SalaryJobsTests
                                                           Box(F, "Yeeaar").Text = "1405"
                                                           CType(Box(F, "Moonth"), ComboBox).SelectedIndex = 6
                                                           Click(F, "cmdRetreive")
+                                                          Box(F, "AstAccCred").Text = "11201"
+                                                          Members.Invoke(Box(F, "AstAccCred"), "OnLeave", EventArgs.Empty)
                                                           Dim G = CType(Box(F, "fgAdvance"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
                                                           TypeCell(G, Enumerable.Range(1, G.Rows - 1).Single(Function(I) G.get_TextMatrix(I, 1) = "9951"), 4, "25000000")
                                                           Click(F, "CmdSave")
