@@ -190,14 +190,16 @@ Err1:
 
     Private Sub fgList_KeyPressEdit(ByVal sender As Object, ByVal EventArgs As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles fgList.KeyPressEdit
 
+        Dim KeyAscii As Integer = AscW(EventArgs.KeyChar)
         Select Case EventArgs.Col
             Case clDiv
-                Call PrgKeyPress(AscW(EventArgs.KeyChar), KeyMode.tNumAndDot)
+                Call PrgKeyPress(KeyAscii, KeyMode.tNumAndDot)
             Case clArticle
-                Call PrgKeyPress(AscW(EventArgs.KeyChar), KeyMode.PrgInt)
+                Call PrgKeyPress(KeyAscii, KeyMode.PrgInt)
             Case Else
-                Call PrgKeyPress(AscW(EventArgs.KeyChar), KeyMode.PrgNumber)
+                Call PrgKeyPress(KeyAscii, KeyMode.PrgNumber)
         End Select
+        If KeyAscii = 0 Then EventArgs.Handled = True
 
     End Sub
 
