@@ -14,7 +14,7 @@ Partial Friend Class frmrenameG
     Private Sub frmrenameG_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         ' This runs on every activation. A hidden, reused instance therefore reselects the current
         ' GroupId, which Load alone would not do.
-        Dsc2.SelectedValue = CStr(GroupId)
+        Dsc2.SelectedValue = GroupId
     End Sub
 
     Private Sub frmrenameG_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
