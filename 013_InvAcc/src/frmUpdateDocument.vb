@@ -236,31 +236,10 @@ ProcErr:
 
                             If IsUpdatable(CurrentRow, eventArgs.Col) = True Then
 
-                                Dim LrecRes As DataTable
-
-
                                 ' A missing AstAccCode or a set AutoDocFlag ends the whole fill at
                                 ' this row with a message. Rows filled before it keep the new code
                                 ' and their yellow mark.
-                                LrecRes = SQLLib.SelectX("Select AutoDocFlag from A_AstAccIdent " & _
-                                                          "Where AstAccCode = " & SqlText(Trim(.get_TextMatrix(.Row, clAstAccCode))), Nothing, "", True, 0, 200, False, False, 3600)
-
-                                If LrecRes.Rows.Count > 0 Then
-                                    Dim b As Boolean
-                                    b = LrecRes.Rows(0)("AutoDocFlag")
-
-                                    If b = True Then
-                                        MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
-                                        LrecRes.Dispose()
-                                        Exit Sub
-                                    End If
-                                Else
-                                    MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
-                                    LrecRes.Dispose()
-                                    Exit Sub
-
-                                End If
-                                LrecRes.Dispose()
+                                If Not IsAstCodeAllowed(.get_TextMatrix(.Row, clAstAccCode)) Then Exit Sub
 
                                 .set_TextMatrix(CurrentRow, clAstAccCode, Trim(.get_TextMatrix(.Row, clAstAccCode)))
                                 ChangeIdRow(CurrentRow, eventArgs.Col)
@@ -274,28 +253,7 @@ ProcErr:
 
                             If IsUpdatable(CurrentRow, eventArgs.Col) = True Then
 
-                                Dim LrecRes As DataTable
-
-
-                                LrecRes = SQLLib.SelectX("Select AutoDocFlag from A_AstAccIdent " & _
-                                                          "Where AstAccCode = " & SqlText(Trim(.get_TextMatrix(.Row, clAstAccCode))), Nothing, "", True, 0, 200, False, False, 3600)
-
-                                If LrecRes.Rows.Count > 0 Then
-                                    Dim b As Boolean
-                                    b = LrecRes.Rows(0)("AutoDocFlag")
-
-                                    If b = True Then
-                                        MsgBox(" معين مورد نظر جزو معين هايي است كه سند زني ندارد ---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
-                                        LrecRes.Dispose()
-                                        Exit Sub
-                                    End If
-                                Else
-                                    MsgBox(" معين مورد نظر تعريف نشده است---" & Trim(.get_TextMatrix(.Row, clAstAccCode)))
-                                    LrecRes.Dispose()
-                                    Exit Sub
-
-                                End If
-                                LrecRes.Dispose()
+                                If Not IsAstCodeAllowed(.get_TextMatrix(.Row, clAstAccCode)) Then Exit Sub
 
                                 .set_TextMatrix(CurrentRow, clAstAccCode, Trim(.get_TextMatrix(.Row, clAstAccCode)))
                                 ChangeIdRow(CurrentRow, eventArgs.Col)
