@@ -6,7 +6,7 @@ Public Class frmMain
 
     Private Const SystemTabs As String = "3:حسابداري انبار|5:انبار|1:فروش|16:پخش|4:دريافت و پرداخت|20:مالي|2:خريد|12:پرسنلي|8:حقوق و دستمزد|15:اموال|21:پيكربندي|40:مديريت"
 
-    ' system | caption | assembly | form type (alternatives after ;) | call: a leading ! opens it outside the MDI window, then
+    ' system | caption | assembly | form type | call: a leading ! opens it outside the MDI window, then
     ' steps split by ; : New(args) for the constructor, Member=Value (or Type.Member=Value), and Method(args); no method shows it.
     Private Const MenuRows As String = "3|رسيد انبار|InvAcc|InvAcc.frmGoodInOut|outcall(1,1,0)
 3|حواله انبار|InvAcc|InvAcc.frmGoodInOut|outcall(1,2,0)
@@ -123,7 +123,7 @@ Public Class frmMain
 4|تعیین ارجاء با وسیله (جک واخواستی یا دایره حقوقی)|RP|RP.frmDevRef|
 4|پورسانت شعب|RP|RP.frmCalcporsant|
 4|ساخت دیسک کلر|AcountExplorer|CreateClearDisk.frmCreateClearDisk|New(Pub1.MyCn,Pub1.MyUserCode)
-20|صدور سند|RP|LANMEDOR.frmDocumentRecodring;RP.frmDocumentRecodring|
+20|صدور سند|RP|RP.frmDocumentRecodring|
 20|تراز حسابها|Mali|Mali.frmAccOverView|
 20|صدور سند|Mali|Mali.frmAccDocuments|
 20|تراز درختي|Mali|Mali.frmDocument|
@@ -349,10 +349,7 @@ Public Class frmMain
     ' Creates the screen of a menu row by its type name, so this part needs no reference to the parts above it.
     Private Sub OpenScreen(F() As String)
         Const BF As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase
-        Dim T As Type = Nothing, Frm As Form = Nothing, Method As String = "", WasShown As Boolean = False
-        For Each N As String In F(3).Split(";"c)
-            If T Is Nothing Then T = Type.GetType(N & ", " & F(2))
-        Next
+        Dim T As Type = Type.GetType(F(3) & ", " & F(2)), Frm As Form = Nothing, Method As String = "", WasShown As Boolean = False
         If T Is Nothing Then
             MsgBox(F(3) & " :فرم يافت نشد", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxRight, "توجه")
             Exit Sub
