@@ -161,15 +161,15 @@ Public Module Tools
     Public Function AllowState(ByVal NState As enmFormState, ByVal OldUser As Integer, ByVal UserCode As Integer, ByVal UserAcR As typAccess, Optional ByVal Silent As Boolean = False) As enmFormState
         Dim Code As Integer
         Select Case NState
-            Case enmFormState.Add : If Not UserAcR.IsWrite Then Code = 14
+            Case enmFormState.Add : If Not UserAcR.IsWrite Then Code = enmMssg.NoWriteAccess
             Case enmFormState.Edit
                 If Not UserAcR.IsMod Then
-                    Code = 15
+                    Code = enmMssg.enmNoMod
                 ElseIf OldUser <> 0 And OldUser <> UserCode And Not UserAcR.IsWriteAll And Not objConnect.DeveloperFlag Then
                     If Not Silent Then Message.Msg("اين سند توسط كاربر ديگري ثبت شده است.")
                     Return enmFormState.View
                 End If
-            Case enmFormState.View, enmFormState.Find : If Not UserAcR.IsRead Then Code = 17
+            Case enmFormState.View, enmFormState.Find : If Not UserAcR.IsRead Then Code = enmMssg.NoAccess
         End Select
         If Code = 0 Then Return NState
         If Not Silent Then Message.eMsg(Code)
