@@ -479,7 +479,7 @@ Partial Friend Class frmDocumentRecodring
     End Sub
 
     Private Sub LblKol_ModalButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LblCost.ModalButtonClick, LblDet.ModalButtonClick, LblAst.ModalButtonClick, LblKol.ModalButtonClick, lblDetailCode3.ModalButtonClick
-        ' The financial system uses the Mali overview form and every other system the LANMEDOR one.
+        ' Every system uses RP's overview form (frmOverView is written only in RP).
         ' This is set before DropDownForm is read below.
         If Pub1.objConnect.SystemCode = Pub1.enmSystemCode.ds_Financial Then
             CodeDropDown.DropDownFormClassName = "RP.frmOverView"
