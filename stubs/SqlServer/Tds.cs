@@ -460,7 +460,7 @@ class TdsSession
                     int ml = r.U8(); c.Type = ml == 1 ? CT.Int1 : ml == 2 ? CT.Int2 : ml == 4 ? CT.Int4 : CT.Int8;
                     int n = r.U8(); if (n == 0) break;
                     long l = 0; for (int i = 0; i < n; i++) l |= (long)r.U8() << (8 * i);
-                    v = n == 1 ? l : n == 2 ? (short)l : n == 4 ? (int)l : l; v = Convert.ToInt64(v); break;
+                    v = n == 1 ? l : n == 2 ? (short)l : n == 4 ? (int)l : l; break;
                 }
             case 0x68: r.U8(); c.Type = CT.Bit; { int n = r.U8(); if (n > 0) v = (long)r.U8(); } break;
             case 0x6D:
