@@ -1055,8 +1055,7 @@ class Engine
             string col = Translator.Quote(t[x].K == K.Name ? t[x].Last : t[x].V);
             if (x + 1 < y && t[x + 1].Is("AS"))
             {
-                var q = new Translated();
-                outCols.Add($"{col} AS ({tr.Expr(t, x + 2, y, q)})"); continue;
+                outCols.Add($"{col} AS ({tr.Expr(t, x + 2, y, new Translated())})"); continue;
             }
             int te = TypeEnd(t, x + 1, y);
             string type = TypeStr(t, x + 1, te);
@@ -1077,8 +1076,7 @@ class Engine
                     if (t[e].IsOp("(")) e = Close(t, e);
                     else if (t[e].IsOp("-") || t[e].IsOp("+")) e += 2;
                     else { e++; if (e < y && t[e].IsOp("(")) e = Close(t, e); }
-                    var q = new Translated();
-                    rest.Add($"DEFAULT ({tr.Expr(t, k + 1, e, q)})"); k = e - 1; continue;
+                    rest.Add($"DEFAULT ({tr.Expr(t, k + 1, e, new Translated())})"); k = e - 1; continue;
                 }
                 if (w.Is("REFERENCES")) { rest.Add("REFERENCES"); rest.Add(Translator.Quote(t[k + 1].Last)); k++; continue; }
                 rest.Add(w.K == K.QId ? Translator.Quote(w.V) : w.ToString());

@@ -279,8 +279,7 @@ class Translator
             {
                 bool table = t.K == K.QId || t.V.Contains('#') || (i > 0 && !ns[i - 1].Group && !ns[i - 1].Case && (ns[i - 1].T.Is("INTO") || ns[i - 1].T.Is("INSERT") || ns[i - 1].T.Is("TABLE")));
                 lastCast = lastWeak = null;
-                var callText = table ? null : Call(t, next.Kids);
-                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : callText, 0)); i++;
+                pieces.Add((table ? (t.K == K.Name ? NameSql(t) : Quote(t.Last)) + " (" + Emit(next.Kids, false) + ")" : Call(t, next.Kids), 0)); i++;
                 if (inList) { itemOps++; itemCast = lastCast; itemWeak = lastWeak ?? WeakType(t.Last); }
                 continue;
             }
