@@ -206,13 +206,13 @@ class Engine
             if (r.Kind == "IF")
             {
                 var q = tr.Query(r.T, r.SelA, r.SelB);
-                Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS {q.Sql}", q, false);
+                Run($"CREATE TEMP TABLE {Translator.Quote(name)} AS {q.Sql}", q);
             }
             else
             {
                 string tv = r.TableVar + "_" + (++tempSeq);
                 f.TableVars[r.TableVar] = tv;
-                Exec($"CREATE TEMP TABLE {Translator.Quote(tv)} {TableBody(r.T, r.ColsA, r.ColsB, out _)}");
+                Exec($"CREATE TEMP TABLE {Translator.Quote(tv)} {TableBody(r.T, r.ColsA, r.ColsB)}");
                 f.Temps.Add(tv);
                 RunStmts(r.Body, new Output(new TdsWriter(), null));
                 // The table variable itself becomes the result, so its columns keep their declared types (a copy would keep only SQLite's affinities).
@@ -241,7 +241,7 @@ class Engine
     // ---- running SQL on SQLite ----
     class Result { public List<string> Names = new(), Decls = new(); public List<object[]> Rows = new(); public int Affected; }
 
-    Result Run(string sql, Translated t, bool read = true)
+    Result Run(string sql, Translated t)
     {
         Program.Trace("  sqlite: " + sql);
         using var c = cn.CreateCommand();
@@ -691,7 +691,7 @@ class Engine
                 if (frame.TableVars.ContainsKey(v)) continue;
                 string name = v + "_" + (++tempSeq);
                 frame.TableVars[v] = name;
-                Exec($"CREATE TEMP TABLE {Translator.Quote(name)} {TableBody(t, i + 1, y, out _)}");
+                Exec($"CREATE TEMP TABLE {Translator.Quote(name)} {TableBody(t, i + 1, y)}");
                 continue;
             }
             int te = TypeEnd(t, i, y);
@@ -1003,7 +1003,7 @@ class Engine
             int j = i + 2; while (!t[j].Is("AS")) j++;
             var q = tr.Query(t, j + 1, s.B);
             if (alter) Exec($"DROP VIEW IF EXISTS {Translator.Quote(name)}");
-            Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q, false);
+            Run($"CREATE VIEW {Translator.Quote(name)} AS {q.Sql}", q);
             Stamp(name, t, s);
             Scalar("DELETE FROM main.__viewtypes WHERE view = @v", ("@v", name));
             if (!q.Star && q.Hints.Count > 0)
@@ -1028,9 +1028,8 @@ class Engine
     }
 
     // CREATE TABLE column list in SQLite's terms: IDENTITY becomes INTEGER PRIMARY KEY AUTOINCREMENT, text compares as SQL Server does.
-    string TableBody(List<Tok> t, int a, int b, out string extra)
+    string TableBody(List<Tok> t, int a, int b)
     {
-        extra = "";
         if (t[a].IsOp("(")) { a++; int d = 1, j = a; for (; j < b; j++) { if (t[j].IsOp("(")) d++; else if (t[j].IsOp(")") && --d == 0) break; } b = j; }
         var items = SplitCommas(t, a, b);
         bool ident = items.Any(p => Enumerable.Range(p.a, p.b - p.a).Any(k => t[k].Is("IDENTITY")));
@@ -1188,7 +1187,7 @@ class Engine
         {
             var nm = t[a + 2].Last;
             bool temp = nm.StartsWith("#");
-            Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b, out _)}");
+            Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {Translator.Quote(nm)} {TableBody(t, a + 3, b)}");
             ColumnTriggers(nm, temp);
             if (temp && frame.Proc != "") frame.Temps.Add(nm);
             return;
@@ -1241,7 +1240,7 @@ class Engine
             {
                 foreach (var (x, y) in SplitCommas(t, k + 1, b))
                 {
-                    var body = TableBody(t, x, y, out _);
+                    var body = TableBody(t, x, y);
                     Exec($"ALTER TABLE {nm} ADD COLUMN {body[1..^1]}");
                     ColumnTriggers(t[a + 2].Last, false);
                 }
@@ -1251,7 +1250,7 @@ class Engine
             else if (t[k].Is("DROP") && t[k + 1].Is("COLUMN")) foreach (var (x, _) in SplitCommas(t, k + 2, b)) Exec($"ALTER TABLE {nm} DROP COLUMN {Translator.Quote(t[x].Last)}");
             return;
         }
-        if (first.Is("TRUNCATE")) { var q0 = new Translated(); Run($"DELETE FROM {tr.Expr(t, a + 2, b, q0)}", q0, false); return; }
+        if (first.Is("TRUNCATE")) { var q0 = new Translated(); Run($"DELETE FROM {tr.Expr(t, a + 2, b, q0)}", q0); return; }
         if (first.Is("INSERT"))
         {
             int k = a + 1; if (t[k].Is("INTO")) k++;
@@ -1265,7 +1264,7 @@ class Engine
                 {
                     var q1 = new Translated();
                     for (int c = 0; c < row.Length; c++) { q1.Vars.Add("@__c" + c); frame.Vars["@__c" + c] = row[c]; }
-                    Run($"INSERT INTO {target} VALUES ({string.Join(", ", Enumerable.Range(0, row.Length).Select(c => "@__c" + c))})", q1, false);
+                    Run($"INSERT INTO {target} VALUES ({string.Join(", ", Enumerable.Range(0, row.Length).Select(c => "@__c" + c))})", q1);
                 }
                 rowCount = cap.Capture.Count;
                 if (!noCount) o.Done(rowCount, true);
@@ -1274,7 +1273,7 @@ class Engine
         }
         if ((first.Is("UPDATE") || first.Is("DELETE")) && JoinedDml(t, a, b) is { } jd)
         {
-            var rj = Run(jd.sql, jd.q, false);
+            var rj = Run(jd.sql, jd.q);
             rowCount = Math.Max(0, rj.Affected);
             if (!noCount) o.Done(rowCount, true);
             return;
@@ -1292,7 +1291,7 @@ class Engine
             var colsDef = probe.Names.Select((n, i) => Translator.Quote(n) + " " + (probe.Decls[i] ?? "")).ToList();
             Exec($"CREATE {(temp ? "TEMP " : "")}TABLE {nm} ({string.Join(", ", colsDef)})");
             if (temp && frame.Proc != "") frame.Temps.Add(q.Into);
-            var r0 = Run($"INSERT INTO {nm} {sql}", q, false);
+            var r0 = Run($"INSERT INTO {nm} {sql}", q);
             rowCount = r0.Affected;
             if (!noCount) o.Done(rowCount, true);
             return;
