@@ -1036,7 +1036,7 @@ class Engine
         var outCols = new List<string>();
         foreach (var (x, y) in items)
         {
-            var sb = new List<string>();
+            var parts = new List<string>();
             if (t[x].Is("CONSTRAINT") || t[x].Is("PRIMARY") || t[x].Is("UNIQUE") || t[x].Is("FOREIGN") || t[x].Is("CHECK") || t[x].Is("INDEX"))
             {
                 int k = x; if (t[k].Is("CONSTRAINT")) k += 2;
@@ -1046,10 +1046,10 @@ class Engine
                 {
                     if (t[k].Is("CLUSTERED") || t[k].Is("NONCLUSTERED")) continue;
                     if (t[k].Is("WITH") || (t[k].Is("ON") && k + 1 < y && (t[k + 1].Is("PRIMARY") || t[k + 1].K == K.QId))) break;
-                    if (pk && ident && t[k].Is("PRIMARY")) { sb.Add("UNIQUE"); k++; continue; }
-                    sb.Add(t[k].K == K.QId ? Translator.Quote(t[k].V) : t[k].K == K.Name ? Translator.Quote(t[k].Last) : t[k].ToString());
+                    if (pk && ident && t[k].Is("PRIMARY")) { parts.Add("UNIQUE"); k++; continue; }
+                    parts.Add(t[k].K == K.QId ? Translator.Quote(t[k].V) : t[k].K == K.Name ? Translator.Quote(t[k].Last) : t[k].ToString());
                 }
-                outCols.Add(string.Join(" ", sb)); continue;
+                outCols.Add(string.Join(" ", parts)); continue;
             }
             string col = Translator.Quote(t[x].K == K.Name ? t[x].Last : t[x].V);
             if (x + 1 < y && t[x + 1].Is("AS"))
@@ -1384,12 +1384,12 @@ class Engine
         if (sql == null) throw new SqlError(4902, $"Cannot find the object \"{table}\" because it does not exist or you do not have permissions.");
         int at = sql.IndexOf(Translator.Quote(col) + " ", StringComparison.OrdinalIgnoreCase);
         if (at < 0) return;
-        int d = 0, i = at; bool q = false;
+        int d = 0, i = at; bool quoted = false;
         for (; i < sql.Length; i++)
         {
             char c = sql[i];
-            if (c == '\'') q = !q;
-            else if (q) continue;
+            if (c == '\'') quoted = !quoted;
+            else if (quoted) continue;
             else if (c == '(') d++;
             else if (c == ')') { if (d == 0) break; d--; }
             else if (c == ',' && d == 0) break;

@@ -159,13 +159,13 @@ class RpcParam
 // One client connection: reads TDS messages and answers them through the engine.
 class TdsSession
 {
-    readonly NetworkStream s;
+    readonly NetworkStream stream;
     int packetSize = 4096;
     uint tdsVersion = 0x74000004;
     public Engine Eng;
     byte[] tranId = new byte[8];
 
-    public TdsSession(TcpClient c) { s = c.GetStream(); }
+    public TdsSession(TcpClient c) { stream = c.GetStream(); }
 
     // MARS: after login the client may wrap TDS packets in SMP frames (16-byte header), one logical session per SID.
     class Smp { public uint Seq, ClientWnd, MyWnd = 4; public List<byte> In = new(); public Queue<byte[]> Out = new(); public MemoryStream Msg; public int Type; public bool Reset; }
@@ -183,14 +183,14 @@ class TdsSession
         lastCheck = now;
         if (!mars)
         {
-            if (!s.DataAvailable) return false;
+            if (!stream.DataAvailable) return false;
             var (_, pkt) = ReadPacket();
             if (pkt != null && pkt[0] == 6) return true;
             if (pkt != null) stash.Enqueue(pkt);
             return false;
         }
         var one = new byte[1];
-        while (s.DataAvailable) { if (!ReadFull(one, 1) || one[0] != 0x53 || !ReadSmp()) return false; }
+        while (stream.DataAvailable) { if (!ReadFull(one, 1) || one[0] != 0x53 || !ReadSmp()) return false; }
         if (!smp.TryGetValue(curSid, out var st) || st.In.Count < 8 || st.In[0] != 6) return false;
         st.In.RemoveRange(0, Math.Min(st.In.Count, (st.In[2] << 8) | st.In[3]));
         return true;
@@ -216,8 +216,8 @@ class TdsSession
             if (mars)
                 foreach (var kv in smp)
                 {
-                    var i = kv.Value.In;
-                    if (i.Count >= 8 && i.Count >= ((i[2] << 8) | i[3])) { int n = (i[2] << 8) | i[3]; var p = i.GetRange(0, n).ToArray(); i.RemoveRange(0, n); return (kv.Key, p); }
+                    var buf = kv.Value.In;
+                    if (buf.Count >= 8 && buf.Count >= ((buf[2] << 8) | buf[3])) { int n = (buf[2] << 8) | buf[3]; var p = buf.GetRange(0, n).ToArray(); buf.RemoveRange(0, n); return (kv.Key, p); }
                 }
             if (stash.Count > 0) return (0, stash.Dequeue());
             var first = new byte[1];
@@ -259,13 +259,13 @@ class TdsSession
         var f = new byte[16 + data.Length];
         f[0] = 0x53; f[1] = (byte)flags; BitConverter.GetBytes((ushort)sid).CopyTo(f, 2); BitConverter.GetBytes((uint)f.Length).CopyTo(f, 4);
         BitConverter.GetBytes(st.Seq).CopyTo(f, 8); BitConverter.GetBytes(st.MyWnd).CopyTo(f, 12);
-        data.CopyTo(f, 16); s.Write(f);
+        data.CopyTo(f, 16); stream.Write(f);
     }
 
     bool ReadFull(byte[] b, int n, int o = 0)
     {
         n += o;
-        while (o < n) { int r = s.Read(b, o, n - o); if (r <= 0) return false; o += r; }
+        while (o < n) { int r = stream.Read(b, o, n - o); if (r <= 0) return false; o += r; }
         return true;
     }
 
@@ -280,7 +280,7 @@ class TdsSession
             p[0] = (byte)type; p[1] = (byte)(off + n >= data.Length ? 1 : 0);
             p[2] = (byte)((n + 8) >> 8); p[3] = (byte)(n + 8); p[6] = id++;
             Array.Copy(data, off, p, 8, n);
-            if (st == null) s.Write(p); else st.Out.Enqueue(p);
+            if (st == null) stream.Write(p); else st.Out.Enqueue(p);
             off += n;
         } while (off < data.Length);
         // Mono's client cannot send SMP ACKs (its control packets fail), so its window is not waited for.
@@ -322,7 +322,7 @@ class TdsSession
         catch (IOException) { }
         catch (SocketException) { }
         catch (Exception e) { Console.Error.WriteLine(e); }
-        finally { Eng?.Close(); s.Close(); }
+        finally { Eng?.Close(); stream.Close(); }
     }
 
     void PreLogin(byte[] d, TdsWriter w)
