@@ -142,7 +142,7 @@ namespace C1.Win.C1Input
             if (DataType == null || DataType == typeof(string) || DataType == typeof(object)) return t;
             var pe = new FormatEventArgs(t) { Text = t };
             if (Parsing != null) { Parsing(this, pe); if (!Equals(pe.Value, t)) return pe.Value; }
-            try { return Convert.ChangeType(DataType == typeof(DateTime) ? (object)t : t.Replace(CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, ""), DataType, CultureInfo.CurrentCulture); }
+            try { return Convert.ChangeType(DataType == typeof(DateTime) ? t : t.Replace(CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator, ""), DataType, CultureInfo.CurrentCulture); }
             catch (Exception) { return value; }
         }
         internal string FormatValue(object v)
