@@ -932,7 +932,7 @@ namespace C1.Win.C1FlexGrid
         }
         public void Subtotal(AggregateEnum f) => Subtotal(f, -1, -1, -1, -1, null);
         // groupOn: a group breaks where any column from the first scrollable one up to groupOn changes, and its row takes those columns' values (the caption at groupOn).
-        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn) => Subtotal(f, level, groupOn, totalOn, (string)null);
+        public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn) => Subtotal(f, level, groupOn, totalOn, null);
         public void Subtotal(AggregateEnum f, int level, int groupOn, int totalOn, string caption) => Subtotal(f, level, groupOn < 0 ? groupOn : Math.Min(cols.Fixed, groupOn), groupOn, totalOn, caption, true);
         public void Subtotal(AggregateEnum f, int level, string groupOn, string totalOn) => Subtotal(f, level, cols.IndexOf(groupOn), cols.IndexOf(groupOn), cols.IndexOf(totalOn), null);
         public void Subtotal(AggregateEnum f, int level, string groupOn, string totalOn, string caption) => Subtotal(f, level, cols.IndexOf(groupOn), cols.IndexOf(groupOn), cols.IndexOf(totalOn), caption);
@@ -1218,7 +1218,7 @@ namespace C1.Win.C1FlexGrid
                 for (int c = fx ? 0 : g.Cols.Fixed; c < g.Cols.Count; c++)
                 {
                     if (vis && !g.Cols[c].Visible) continue;
-                    SetCell(row, xc++, disp || r < g.Rows.Fixed ? (object)g.GetDataDisplay(r, c) : g.GetData(r, c));
+                    SetCell(row, xc++, disp || r < g.Rows.Fixed ? g.GetDataDisplay(r, c) : g.GetData(r, c));
                 }
             }
             Write(wb, file);
