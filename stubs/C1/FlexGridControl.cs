@@ -664,7 +664,7 @@ namespace C1.Win.C1FlexGrid
         bool AddNewRow()
         {
             var e = new RowColEventArgs(rows.Count, col); BeforeAddRow?.Invoke(this, e); if (e.Cancel) return false;
-            if (view != null) { var dr = view.Table.NewRow(); view.Table.Rows.Add(dr); } else rows.Add();
+            if (view != null) view.Table.Rows.Add(view.Table.NewRow()); else rows.Add();
             Arrange(); AfterAddRow?.Invoke(this, new RowColEventArgs(rows.Count - 1, col));
             return true;
         }
@@ -1126,7 +1126,7 @@ namespace C1.Win.C1FlexGrid
         public bool PrintGrid(string docName, bool showDialog) => PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
         public bool PrintGrid(string docName, bool showDialog, int orientation, int marginLR, int marginTB)
         {
-            var ps = PrintParameters.PrintDocument.DefaultPageSettings; ps.Landscape = orientation == 2;
+            PrintParameters.PrintDocument.DefaultPageSettings.Landscape = orientation == 2;
             return PrintGrid(docName, PrintGridFlags.ShowPreviewDialog, "", "");
         }
         public bool PrintGrid(string docName, PrintGridFlags flags) => PrintGrid(docName, flags, "", "");
