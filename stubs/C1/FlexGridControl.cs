@@ -925,8 +925,8 @@ namespace C1.Win.C1FlexGrid
                 case AggregateEnum.Var: case AggregateEnum.Std: case AggregateEnum.VarPop: case AggregateEnum.StdPop:
                     if (n < 2) return 0;
                     double m = v.Average(), ss = v.Sum(x => (x - m) * (x - m));
-                    double var = ss / (f == AggregateEnum.VarPop || f == AggregateEnum.StdPop ? n : n - 1);
-                    return f == AggregateEnum.Std || f == AggregateEnum.StdPop ? Math.Sqrt(var) : var;
+                    double variance = ss / (f == AggregateEnum.VarPop || f == AggregateEnum.StdPop ? n : n - 1);
+                    return f == AggregateEnum.Std || f == AggregateEnum.StdPop ? Math.Sqrt(variance) : variance;
             }
             return 0;
         }
