@@ -777,7 +777,7 @@ namespace C1.Win.C1FlexGrid
         }
         void Editor_KeyPress(object sender, KeyPressEventArgs e)
         {
-            if (e.KeyChar == '\r' || e.KeyChar == (char)27 || e.KeyChar == '\t') { e.Handled = true; return; }
+            if (e.KeyChar == '\r' || e.KeyChar == (char)Keys.Escape || e.KeyChar == '\t') { e.Handled = true; return; }
             var ke = new KeyPressEditEventArgs(editRow, editCol, e.KeyChar); KeyPressEdit?.Invoke(this, ke);
             e.Handled = ke.Handled; if (ke.KeyChar != e.KeyChar) e.KeyChar = ke.KeyChar;
         }
