@@ -73,7 +73,7 @@ namespace C1.Win.C1FlexGrid.Classic
             ColFormat = new Indexed<string>(c => C[c].Format, (c, v) => C[c].Format = v);
             ColComboList = new Indexed<string>(get_ColComboList, set_ColComboList);
             ColEditMask = new Indexed<string>(c => C[c].EditMask, (c, v) => C[c].EditMask = v);
-            ColSort = new Indexed<SortSettings>(c => (SortSettings)colSort(c), (c, v) => C[c].Sort = v == SortSettings.flexSortNone ? SortFlags.None : ((int)v % 2 == 0 ? SortFlags.Descending : SortFlags.Ascending));
+            ColSort = new Indexed<SortSettings>(c => colSort(c), (c, v) => C[c].Sort = v == SortSettings.flexSortNone ? SortFlags.None : ((int)v % 2 == 0 ? SortFlags.Descending : SortFlags.Ascending));
             ColData = new Indexed<object>(c => C[c].UserData, (c, v) => C[c].UserData = v);
             RowData = new Indexed<object>(r => R[r].UserData, set_RowData);
             MergeCol = new Indexed<bool>(c => C[c].AllowMerging, set_MergeCol);
@@ -84,7 +84,7 @@ namespace C1.Win.C1FlexGrid.Classic
             RowIsVisible = new Indexed<bool>(get_RowIsVisible, (r, v) => { });
             RowOutlineLevel = new Indexed<int>(r => R[r].level, (r, v) => R[r].Node.Level = v);
         }
-        int colSort(int c) => C[c].Sort == SortFlags.Descending ? 2 : C[c].Sort == SortFlags.Ascending ? 1 : 0;
+        SortSettings colSort(int c) => C[c].Sort == SortFlags.Descending ? SortSettings.flexSortGenericDescending : C[c].Sort == SortFlags.Ascending ? SortSettings.flexSortGenericAscending : SortSettings.flexSortNone;
 
         public new int Rows { get => R.Count; set => R.Count = value; }
         public new int Cols { get => C.Count; set => C.Count = value; }
@@ -215,7 +215,7 @@ namespace C1.Win.C1FlexGrid.Classic
                         case CellPropertySettings.flexcpFont: Own().Font = v as Font; break;
                         case CellPropertySettings.flexcpFontBold: { var st = Own(); var f = st.Font ?? Font; st.Font = new Font(f, Convert.ToBoolean(v) ? f.Style | FontStyle.Bold : f.Style & ~FontStyle.Bold); break; }
                         case CellPropertySettings.flexcpFontStrikethru: { var st = Own(); var f = st.Font ?? Font; st.Font = new Font(f, Convert.ToBoolean(v) ? f.Style | FontStyle.Strikeout : f.Style & ~FontStyle.Strikeout); break; }
-                        case CellPropertySettings.flexcpAlignment: { var a = Convert.ToInt32(v); Own().TextAlign = a == 9 ? TextAlignEnum.GeneralCenter : (TextAlignEnum)a; break; }
+                        case CellPropertySettings.flexcpAlignment: { var a = Convert.ToInt32(v); Own().TextAlign = a == (int)AlignmentSettings.flexAlignGeneral ? TextAlignEnum.GeneralCenter : (TextAlignEnum)a; break; }
                         case CellPropertySettings.flexcpCustomFormat: Own().Format = Convert.ToString(v); break;
                     }
                 }
@@ -238,7 +238,7 @@ namespace C1.Win.C1FlexGrid.Classic
         // behaviour settings
         public EditableSettings Editable { get => AllowEditing ? EditableSettings.flexEDKbdMouse : EditableSettings.flexEDNone; set => AllowEditing = value != 0; }
         ExplorerBarSettings explorer;
-        public ExplorerBarSettings ExplorerBar { get => explorer; set { explorer = value; AllowSorting = ((int)value & 1) != 0 ? AllowSortingEnum.SingleColumn : AllowSortingEnum.None; } }
+        public ExplorerBarSettings ExplorerBar { get => explorer; set { explorer = value; AllowSorting = (value & ExplorerBarSettings.flexExSort) != 0 ? AllowSortingEnum.SingleColumn : AllowSortingEnum.None; } }
         public new SelModeSettings SelectionMode
         {
             get => base.SelectionMode == SelectionModeEnum.ListBox ? SelModeSettings.flexSelectionListBox : base.SelectionMode == SelectionModeEnum.RowRange ? SelModeSettings.flexSelectionByRow : base.SelectionMode == SelectionModeEnum.ColumnRange ? SelModeSettings.flexSelectionByColumn : SelModeSettings.flexSelectionFree;
