@@ -279,7 +279,7 @@ namespace DevExpress.XtraCharts.Wizard
         {
             using (var f = new Form { Text = "Chart", Width = 400, Height = 300, StartPosition = FormStartPosition.CenterParent })
             {
-                var p = new PropertyGrid { Dock = DockStyle.Fill, SelectedObject = chart?.SeriesTemplate }; f.Controls.Add(p);
+                f.Controls.Add(new PropertyGrid { Dock = DockStyle.Fill, SelectedObject = chart?.SeriesTemplate });
                 var r = f.ShowDialog(); chart?.RefreshData(); return r;
             }
         }
