@@ -205,7 +205,7 @@ namespace DevExpress.XtraGrid
     {
         public GridSummaryItem() { }
         public GridSummaryItem(SummaryItemType type, string field, string format) { SummaryType = type; FieldName = field; DisplayFormat = format; }
-        SummaryItemType type = SummaryItemType.None; string field = "";
+        SummaryItemType type = SummaryItemType.None;
         public SummaryItemType SummaryType { get => type; set { type = value; Owner?.View?.UpdateSummary(); } }
         public string FieldName { get => field; set { field = value ?? ""; Owner?.View?.UpdateSummary(); } }
         public string DisplayFormat { get; set; } = "";
