@@ -55,7 +55,7 @@ namespace DevExpress.XtraEditors.Controls
         public Image Image { get => ImageOptions.Image; set => ImageOptions.Image = value; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public int Index { get; internal set; }
-        // Draws the button's face: its caption, else a sign for its kind.
+        // Draws a sign for the button's kind on its face (for a button with neither caption nor image).
         internal void Paint(Graphics g, Rectangle r, Color color)
         {
             int cx = r.X + r.Width / 2, cy = r.Y + r.Height / 2;
