@@ -290,8 +290,8 @@ namespace Telerik.WinControls.UI
         public int DefaultItemsCountInDropDown { get; set; }
         public RadCheckedDropDownList() { CheckOnClick = true; }
         public new List<RadCheckedListDataItem> CheckedItems =>
-            CheckedIndices.Cast<int>().Select(i => Items[i] is RadCheckedListDataItem d ? Set(d, i)
+            CheckedIndices.Cast<int>().Select(i => Items[i] is RadCheckedListDataItem d ? WithRowIndex(d, i)
                 : new RadCheckedListDataItem { Text = GetItemText(Items[i]), Value = FilterItemOnProperty(Items[i], ValueMember), RowIndex = i }).ToList();
-        static RadCheckedListDataItem Set(RadCheckedListDataItem d, int i) { d.RowIndex = i; return d; }
+        static RadCheckedListDataItem WithRowIndex(RadCheckedListDataItem d, int i) { d.RowIndex = i; return d; }
     }
 }
