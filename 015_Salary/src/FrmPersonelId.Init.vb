@@ -47,9 +47,9 @@ Partial Friend Class FrmPersonelId
         Me.Sex = New Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray(Me.components)
         Me.Mariage = New Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray(Me.components)
         Me.IsAdvance = New Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray(Me.components)
-        Me.Sex.SetIndex(Me._Sex_0, CType(0, Short)) : Me.Sex.SetIndex(Me._Sex_1, CType(1, Short))
-        Me.Mariage.SetIndex(Me._Mariage_0, CType(0, Short)) : Me.Mariage.SetIndex(Me._Mariage_1, CType(1, Short))
-        Me.IsAdvance.SetIndex(Me._IsAdvance_0, CType(0, Short)) : Me.IsAdvance.SetIndex(Me._IsAdvance_1, CType(1, Short))
+        Me.Sex.SetIndex(Me._Sex_0, 0) : Me.Sex.SetIndex(Me._Sex_1, 1)
+        Me.Mariage.SetIndex(Me._Mariage_0, 0) : Me.Mariage.SetIndex(Me._Mariage_1, 1)
+        Me.IsAdvance.SetIndex(Me._IsAdvance_0, 0) : Me.IsAdvance.SetIndex(Me._IsAdvance_1, 1)
         Me.SSTab1 = New TabControl : Me.SplitMain = New SplitContainer
         Me.Grid = New DevExpress.XtraGrid.GridControl : Me.GV = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.adcPcodeSource = New BindingSource(Me.components) : Me.adcPcodeNav = New BindingNavigator(Me.components)
