@@ -66,7 +66,7 @@ namespace ZenriRia.Biz.TTACServiceRefrence
 
     public class StatisticsServiceClient : ClientBase<IStatisticsService>
     {
-        // SOAP 1.2 over HTTP, as the endpoint's name says; the address comes from the setting, never from the code.
+        // SOAP 1.2 over HTTP, as the endpoint's name says; the address comes from the setting, a local one only when the setting is missing.
         public StatisticsServiceClient(string endpointConfigurationName)
             : base(new CustomBinding(new TextMessageEncodingBindingElement(MessageVersion.Soap12WSAddressing10, System.Text.Encoding.UTF8), new HttpTransportBindingElement { MaxReceivedMessageSize = int.MaxValue }),
                    new EndpointAddress(ConfigurationManager.AppSettings["TTACServiceAddress"] ?? "http://localhost:8733/StatisticsService.svc")) { }
