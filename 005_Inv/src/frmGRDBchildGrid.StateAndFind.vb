@@ -5,7 +5,7 @@ Partial Friend Class frmGRDBchildGrid
 
     ''' <summary>
     ''' Starts a new request (type 1805): the branch list is filled once, the header is cleared and
-    ''' both grids get the goods of the chosen branch with empty amounts, sale goods in GoodGrid and
+    ''' both grids get the goods with the chosen branch's stock and empty amounts, sale goods in GoodGrid and
     ''' award goods (award 100) in GoodgridJavayez.
     ''' </summary>
     Private Sub GetData()
