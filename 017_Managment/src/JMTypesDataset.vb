@@ -697,11 +697,9 @@ Partial Public Class JMTypesDataset
 
     Partial Public Class BaseTypeRow
         Inherits Global.System.Data.DataRow
-        Private tableBaseType As BaseTypeDataTable
 
         Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
             MyBase.New(rb)
-            Me.tableBaseType = CType(Me.Table, BaseTypeDataTable)
         End Sub
     End Class
 
