@@ -1,4 +1,4 @@
-' The grid and view that frmGRDBchildGrid and frmDscsrchGrid name under Inv.MyXtraGrid: a GridControl whose default view is a MyGridView.
+' The grid and view that frmGRDBchildGrid and frmDscsrchGrid name under Inv.MyXtraGrid: a plain GridControl and GridView.
 Namespace MyXtraGrid
     Public Class MyGridControl
         Inherits DevExpress.XtraGrid.GridControl
