@@ -25,8 +25,7 @@ Public Class AssetJobs5Tests
                 Dim Box = All(Dates(CInt(D.Split(" "c)(0)))).OfType(Of TextBox).First
                 Box.SelectAll()
                 For Each Ch In D.Split(" "c)(1)
-                    Dim M = Message.Create(Box.Handle, &H102, New IntPtr(AscW(Ch)), IntPtr.Zero)
-                    Members.Invoke(Box, "WndProc", M)
+                    Members.Invoke(Box, "WndProc", Message.Create(Box.Handle, &H102, New IntPtr(AscW(Ch)), IntPtr.Zero))
                 Next
             Next
             AssetJobsTests.Press(F, "انتخاب کالاهای دارای شرایط محاسبه استهلاک")
