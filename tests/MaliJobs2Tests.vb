@@ -171,9 +171,9 @@ Public Class MaliJobs2Tests
         Try
             MaliJobsTests.FromRibbon("انتقال اسناد مالی و کلیه اطلاعات مرتبط", Sub(F)
                 Dim S = CType(F, Mali.frmSyncDocs)
-                Dim Me_ = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT")
+                Dim ThisServer = "127.0.0.1," & Environment.GetEnvironmentVariable("SQLSTANDIN_PORT")
                 Assert.True(S.txtDdb.Enabled AndAlso S.txtDatabaseNameD.Enabled) ' (the destination is typed by a developer user such as admin; others take it from the settings)
-                S.txtDatabaseNameS.Text = Me_ : S.txtDatabaseNameD.Text = Me_ : S.txtDdb.Text = "mistrans"
+                S.txtDatabaseNameS.Text = ThisServer : S.txtDatabaseNameD.Text = ThisServer : S.txtDdb.Text = "mistrans"
                 S.TxtUserS.Text = "admin" : S.TxtPassS.Text = "admin" : S.TxtUserD.Text = "admin" : S.TxtPassD.Text = "admin"
                 S.MskDateFrom.Text = "1405/03/10" : S.MskDateTo.Text = "1405/03/11"
                 Dim Texts = MaliJobsTests.Yes(Sub()
