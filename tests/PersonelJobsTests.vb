@@ -171,7 +171,7 @@ Public Class PersonelJobsTests
             Dim Texts = OnScreen("پرسنلي", "تاييد احكام پيش نويس", Sub(F)
                                                                     Box(F, "Pcode1").Text = "9951"
                                                                     Box(F, "Pcode2").Text = "9952"
-                                                                    Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                                    Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
                                                                     Assert.Equal(3, CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic).Rows)
                                                                     Click(F, "cmdAll")
                                                                     Click(F, "CmdOk")

@@ -494,7 +494,7 @@ Public Class SalaryJobsTests
         Dim Texts = OnScreen("پرسنلي", "تاييد احكام پيش نويس", Sub(F)
                                                       Box(F, "Pcode1").Text = "9955"
                                                       Box(F, "Pcode2").Text = "9955"
-                                                      Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                      Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
                                                       Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
                                                       Assert.Equal(2, G.Rows)
                                                       G.SetCellCheck(1, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
@@ -910,7 +910,7 @@ Public Class SalaryJobsTests
         Return OnScreen("پرسنلي", Button, Sub(F)
                                               Box(F, If(Leave, "pcode1", "Pcode1")).Text = Pcode
                                               Box(F, "Pcode2").Text = Pcode
-                                              If Leave Then Members.Invoke(Box(F, "Pcode2"), "OnLeave", EventArgs.Empty) Else Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                              If Leave Then Members.Invoke(Box(F, "Pcode2"), "OnLeave", EventArgs.Empty) Else Members.Invoke(Box(F, "Pcode2"), "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Return)))
                                               Dim G = CType(Box(F, "fgPreSal"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
                                               Assert.Equal(2, G.Rows)
                                               G.SetCellCheck(1, 1, C1.Win.C1FlexGrid.CheckEnum.Checked)
