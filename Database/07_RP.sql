@@ -252,9 +252,9 @@ GO
 -- credit for a payment), each line on the voucher's branch as its cost center (a row's own branch first), on document @tempDocNo or, with -1, on the next temporary number of the year. RecPay keeps the document and its idAutoDoc.
 CREATE PROCEDURE R_spCreateAutoDocument @sysCode smallint, @UserCode int, @idRP int, @tempDocNo int
 AS
-DECLARE @FinancYear nvarchar(4), @DevID smallint, @RPCode smallint, @Date int, @StrDate nvarchar(10), @Price decimal(18,0), @Desc nvarchar(500), @Detail2 int,
-    @AstCode int, @OpCode int, @idAutoDoc int, @No int, @Branch int
-SELECT @FinancYear = R.FinancYear, @DevID = R.DevID, @RPCode = R.RPCode, @Date = R.ReceiveDate, @StrDate = R.StrReceiveDate, @Price = R.Price,
+DECLARE @FinancYear nvarchar(4), @RPCode smallint, @Date int, @StrDate nvarchar(10), @Price decimal(18,0), @Desc nvarchar(500), @Detail2 int,
+    @AstCode int, @OpCode int, @idAutoDoc int, @Branch int
+SELECT @FinancYear = R.FinancYear, @RPCode = R.RPCode, @Date = R.ReceiveDate, @StrDate = R.StrReceiveDate, @Price = R.Price,
     @Desc = D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(R.Description, ''), @Detail2 = R.DetailCode2, @AstCode = D.AstCode, @OpCode = D.DocOpCode, @Branch = R.Branch
 FROM RecPay R INNER JOIN R_Device D ON D.DevID = R.DevID WHERE R.idRP = @idRP
 IF @FinancYear IS NULL RETURN
@@ -288,9 +288,9 @@ GO
 -- cheque stood on before (the previous status's account, else the instrument's), for the cheque's amount, on its branch; the status row keeps it.
 CREATE PROCEDURE R_spCreateAutoDoc_stChng @idStatus int, @OpCode int, @sysCode smallint, @AstAcc int, @DetailAcc2 int, @PArticl4 nvarchar(200), @UserCode int
 AS
-DECLARE @idRP int, @FinancYear nvarchar(4), @DevID smallint, @Status smallint, @Date int, @StrDate nvarchar(10), @RPCode smallint, @Price decimal(18,0),
+DECLARE @idRP int, @FinancYear nvarchar(4), @Date int, @StrDate nvarchar(10), @RPCode smallint, @Price decimal(18,0),
     @NewAst int, @OldAst int, @OldDetail int, @Desc nvarchar(500), @No int, @idAutoDoc int, @Branch int
-SELECT @idRP = S.idRP, @FinancYear = S.FinancYear, @DevID = S.DevID, @Status = S.StatusCode, @Date = S.StatusDate, @StrDate = S.StrStatusDate,
+SELECT @idRP = S.idRP, @FinancYear = S.FinancYear, @Date = S.StatusDate, @StrDate = S.StrStatusDate,
     @NewAst = T.AstCode, @Desc = T.StatusName + N' ' + D.DevName + N' ' + CAST(R.ReceiveNo AS nvarchar(20)) + N' ' + ISNULL(CAST(R.CheqNo AS nvarchar(20)), '') + ISNULL(@PArticl4, ''),
     @RPCode = R.RPCode, @Price = R.Price, @OldAst = D.AstCode, @OldDetail = R.DetailCode2, @Branch = R.Branch
 FROM R_RPStatus S INNER JOIN RecPay R ON R.idRP = S.idRP INNER JOIN R_Device D ON D.DevID = S.DevID

@@ -830,7 +830,7 @@ GO
 CREATE PROCEDURE INA_spDocControlDocGen @FinancYear nvarchar(4), @DocDate int, @SysCode smallint, @UserCode int
 AS
 BEGIN
-    DECLARE @idRD int, @R int, @DateType smallint, @Note nvarchar(500)
+    DECLARE @idRD int, @R int, @DateType smallint
     SET @DateType = CASE WHEN @DocDate IS NULL THEN 1 ELSE 2 END
     SELECT @idRD = MIN(idrd) FROM #idrds
     WHILE @idRD IS NOT NULL
