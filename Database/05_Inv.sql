@@ -160,7 +160,6 @@ BEGIN
     GROUP BY h.FinancYear, h.InvCode, d.GoodCode, ISNULL(d.BatchNo, 0), ISNULL(d.BatchYear, h.FinancYear)
 END
 GO
-GO
 -- Voucher lines of the types that take a price estimate (frmEstRep: filtered by RDDate, RDType, RDNo, InvCode, TypeNo, Fee; Estimated once an estimate voucher is linked).
 CREATE VIEW INA_vwEstimatableRec
 AS
@@ -259,7 +258,6 @@ AS
 SELECT B.*, G.GoodName, G.CountUnit
 FROM G_GoodBatch B
 LEFT JOIN Good G ON G.GoodCode = B.GoodCode
-GO
 GO
 -- Stock of each good at each location (frmLocationUpdate): receipt lines (RDType 1) less delivery lines placed at the location, the date of the
 -- last line; a location that holds nothing is listed once with no year, good or stock.

@@ -694,7 +694,6 @@ BEGIN
     END
 END
 GO
-GO
 -- 011 invoice list
 -- FrmFactHeader's print (SaleFact4.rpt): invoice @FactNo of type @TypeNo and year @FinancYear, a row per line with its header, good and names.
 CREATE FUNCTION dbo.FactfnChapone (@TypeNo smallint, @FinancYear int, @FactNo int)
