@@ -7,7 +7,8 @@ Public Class AssetImportDataTests
     ' the year lists a unit of each delivery with its number and year, and the second one clicked shows its delivery on the panel; a range before them shows
     ' the screen's "nothing found". Both then selected, their goods added as asset names (94010001, next in the asset category, is held by a good of
     ' another category typed on 013's "معرفي كالا", so the name takes 94010002), the panel filled (class, purchase kind, place, custodian, receiver,
-    ' price, scrap value, a cost centre: a detail account of class type 4 entered on 013) and applied, and saved: two assets in use with their delivery and the values typed.
+    ' price, scrap value, a cost centre: a detail account of class type 4 entered on 013) and applied, the first one's plate typed as 12 (the second keeps 2, a part of it), and saved:
+' two assets in use with their delivery, their plates and the values typed.
     <Fact>
     Public Sub DeliveriesAreListedAsAssetsToTakeIn()
         Dim Goods As New AssetJobs4Tests, Lists As New AssetJobsTests
@@ -49,6 +50,11 @@ Public Class AssetImportDataTests
             Next
             Members.Invoke(F, "TXTPerson_Leave", Nothing, EventArgs.Empty)
             AssetJobsTests.Press(F, "اعمال")
+            G.ClearSelection()
+            G.SelectRow(0)
+            Members.Invoke(F, "EqGrid_refresh")
+            AssetJobsTests.Box(Of Control)(F, "txtBH").Text = "12"
+            AssetJobsTests.Press(F, "اعمال")
             Dim Said = AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "ذخیره اطلاعات دارایی ها"))
             Assert.Equal({"اطلاعات وارد شده صحیح است!", "کلیه اطلاعات منتقل شد"}, {Said.First, Said.Last})
         End Sub)
@@ -56,5 +62,6 @@ Public Class AssetImportDataTests
         Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي اداره مركزي در حال استفاده طبقه دوم آقاي امين " & Day & " 15000000 15000000 1001 " & N & " 1405 1000000").ToArray,
                      BuyConfigJobsTests.Rows("Select mc, zclb, zjfs, sybm, syqk, cfdd, bgry, rzrq, dj, zcyz, DetailCode, rdnouse, yearrdnouse, valdispose From As_zcMain Order By rdnouse").Split({" | "}, StringSplitOptions.None))
         Assert.Equal("94010002 رايانه روميزي", BuyConfigJobsTests.Rows("Select GoodCode, GoodName From Good Where CatCode = 9401"))
+        Assert.Equal("12 | 2", BuyConfigJobsTests.Rows("Select bh From As_zcMain Order By rdnouse"))
     End Sub
 End Class

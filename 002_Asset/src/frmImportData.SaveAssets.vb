@@ -54,7 +54,7 @@ Partial Public Class frmImportData
 
                 ' Single quotes are doubled so a tag containing an apostrophe still gives valid
                 ' SQL.
-                ss = "select bh from As_zcMain where bh Like '%" & Replace(Convert.ToString(EqGrid.GetRowCellValue(rowno, EqGrid.Columns("bh"))), "'", "''") & "%'"
+                ss = "select bh from As_zcMain where bh = '" & Replace(Convert.ToString(EqGrid.GetRowCellValue(rowno, EqGrid.Columns("bh"))), "'", "''") & "'"
                 Dim nocheck As DataTable = JMPUB.SQLLib.SelectX(ss)
 
                 ' Each row gets its own transaction, so rows committed earlier stay saved if a
