@@ -1,7 +1,7 @@
 Imports JMPUB
 Imports Xunit
 
-' 002_Asset ("اموال"), further jobs: assets taken in from the warehouse's receipts and deliveries (FrmImportRec, FrmImportDlv).
+' 002_Asset ("اموال"), further jobs: assets taken in from the warehouse's receipts and deliveries (FrmImportRec, FrmImportDlv) and from a sheet (FrmImport).
 Public Class AssetJobs4Tests
     ' Goods of a category of the class the import screens list as asset names (013 frmCategory).
     Public Sub New()
@@ -78,6 +78,46 @@ Public Class AssetJobs4Tests
         End Sub)
         Assert.Equal("1 رايانه روميزي 96010001 در حال استفاده " & DateConvert.DtoN(Day) & " 12000000 " & DNo & " 1405 انبار مركزي",
                      Rows("Select bh, mc, gbbh, syqk, rzrq, zcyz, tempdocno, docyear, invname From As_zcMain Order By bh"))
+    End Sub
+
+    ' A sheet of one asset whose custodian (typed on "اطلاعات پایه") is O'Brien, loaded on "انتقال اطلاعات به بانک اطلاعاتی(اکسل)", moved to the
+    ' destination, its errors shown (no message) and taken in: the asset is saved with its custodian.
+    <Fact>
+    Public Sub SheetAssetWithAnApostropheIsCheckedAndTakenIn()
+        AssetJobsTests.Screen("اموال", "اطلاعات پایه", Sub(F)
+            AssetJobsTests.Box(Of DevExpress.XtraEditors.ComboBoxEdit)(F, "TypeCmb").SelectedIndex = 5
+            AssetJobsTests.Click(F, "BTNAdd")
+            AssetJobsTests.Box(Of Control)(F, "TXTName").Text = "O'Brien"
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "BTNSave")))
+        End Sub)
+        Dim Sheet = IO.Path.Combine(IO.Path.GetTempPath(), "AssetJobs4-assets.xlsx")
+        Ui.Run(Sub()
+                   Dim Cells = {New Object() {"", "bh", "mc", "xh", "zclb", "gbbh", "xxpz", "sccj", "ccrq", "zjfs", "sybm", "syqk", "cfdd", "bgry", "rzrq", "sl", "dw", "dj", "zcyz", "ljzj", "zcjz", "jczl", "zjff", "nx", "djrq", "djr"},
+                                New Object() {"", "1", "رايانه روميزي", "", "", "96010001", "", "", "1405/01/15", "", "", "در حال استفاده", "", "O'Brien", "1405/01/15", 1.0, "دستگاه", 15000000.0, 15000000.0, 0.0, 15000000.0, 0.0, "روش خط مستقيم (خط مستقيم)", 5.0, "", ""}}
+                   Dim X As New C1.Win.C1FlexGrid.Classic.C1FlexGridClassic With {.FixedRows = 0, .FixedCols = 0, .Rows = 2, .Cols = 26}
+                   For R = 0 To 1
+                       For C = 0 To 25
+                           X.Item(R, C) = Cells(R)(C)
+                       Next
+                   Next
+                   X.SaveExcel(Sheet)
+               End Sub)
+        AssetJobsTests.Screen("اموال", "انتقال اطلاعات به بانک اطلاعاتی(اکسل)", Sub(F)
+            Dim Src = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)(F, "FlxScr")
+            Dim Dst = AssetJobsTests.Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "FlxDst")
+            Dim Dlg As FileDialog = Members.Field(F, "_OpenFileDialogExcel")
+            Assert.Single(AssetJobsTests.Shown(Sub() Tlb(F, "TlbOpen"), Sub(D)
+                                                                          CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = Sheet
+                                                                          CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                      End Sub))
+            Members.Invoke(Src, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.A))
+            Assert.Empty(AssetJobsTests.Shown(Sub() Tlb(F, "TlbValid")))
+            CType(Members.Field(F, "_TlbErrorCheck"), C1.Win.C1Ribbon.RibbonCheckBox).Checked = True
+            Dst.Row = 1
+            Assert.Empty(AssetJobsTests.Shown(Sub() Dst.Refresh()))
+            Assert.Equal({"کاربر محترم", "کلیه اطلاعات"}, AssetJobsTests.Shown(Sub() Tlb(F, "TlbImport")).Select(Function(T) String.Join(" ", T.Trim.Split(" "c).Take(2))).ToArray)
+        End Sub)
+        Assert.Equal("1 رايانه روميزي O'Brien 1 15000000", Rows("Select bh, mc, bgry, sl, zcyz From As_zcMain"))
     End Sub
 
     ' With no goods category of class 4, the delivered computer's good added as an asset name on "ورود مشخصات اموال و دارایی" gives the screen's error list (no hang).

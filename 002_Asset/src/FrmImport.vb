@@ -256,79 +256,77 @@ LocalError:
         TlbErrorCheck.Checked = False
         On Error GoTo LocalError
         For i As Integer = 1 To FlxDst.Rows.Count - 1
-            Dim SqlStr As String = "select * from As_zcMain where bh Like '%" & FlxDst.Item(i, 1) & "%'"
-            Dim RequestDT As DataTable = SelectX(SqlStr, Nothing, "", True, 0, 200, False, False, 3600)
+            Dim SqlStr As String = "select * from As_zcMain where bh = @p0"
+            Dim RequestDT As DataTable = SelectWithParams(SqlStr, Convert.ToString(FlxDst.Item(i, 1)))
 
             Dim CmdTxtFiledsName As String = ""
             Dim CmdTxtFiledsVlaues As String = ""
             Dim CmdTxtUpdate As String = ""
+            Dim CmdArgs() As Object = {Trim(FlxDst.Item(i, Colbh).ToString), FlxDst.Item(i, Colmc).ToString, FlxDst.Item(i, Colxh).ToString, FlxDst.Item(i, Colzclb).ToString, Convert.ToString(FlxDst.Item(i, Colgbbh)), FlxDst.Item(i, Colxxpz).ToString, FlxDst.Item(i, Colsccj).ToString, DtoN(IIf(IsNothing(FlxDst.Item(i, Colccrq)), "", FlxDst.Item(i, Colccrq)).ToString),
+                Convert.ToString(FlxDst.Item(i, Colzjfs)), FlxDst.Item(i, Colsybm).ToString, FlxDst.Item(i, Colsyqk).ToString, FlxDst.Item(i, Colcfdd).ToString, Convert.ToString(FlxDst.Item(i, Colbgry)), DtoN(FlxDst.Item(i, Colrzrq).ToString), FlxDst.Item(i, Colsl), FlxDst.Item(i, Coldw).ToString,
+                FlxDst.Item(i, Coldj), FlxDst.Item(i, Colzcyz), FlxDst.Item(i, Colljzj), FlxDst.Item(i, Colzcjz), FlxDst.Item(i, Coljczl), FlxDst.Item(i, Colzjff).ToString, FlxDst.Item(i, Colnx), DtoN(FlxDst.Item(i, Coldjrq).ToString), Convert.ToString(FlxDst.Item(i, Coldjr))}
             If RequestDT.Rows.Count = 0 Then
                 CmdTxtFiledsName = "INSERT INTO dbo.As_zcMain ( bh ,mc ,xh ,zclb ,gbbh ,xxpz ,sccj ,ccrq ,zjfs ,sybm ,syqk ,cfdd ,bgry ,rzrq ,sl ,dw ,dj ,zcyz ,ljzj ,zcjz ,jczl ,zjff ,nx ,djrq ,djr ) "
-                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & "Values('" & Trim(FlxDst.Item(i, Colbh).ToString) & "','" & FlxDst.Item(i, Colmc).ToString & "','" & FlxDst.Item(i, Colxh).ToString & "','" & FlxDst.Item(i, Colzclb).ToString & "','" & FlxDst.Item(i, Colgbbh) & "','" & FlxDst.Item(i, Colxxpz).ToString & "','" & FlxDst.Item(i, Colsccj).ToString & "'," & DtoN(IIf(IsNothing(FlxDst.Item(i, Colccrq)), "", FlxDst.Item(i, Colccrq)).ToString) & ",'"
-                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & FlxDst.Item(i, Colzjfs) & "','" & FlxDst.Item(i, Colsybm).ToString & "','" & FlxDst.Item(i, Colsyqk).ToString & "','" & FlxDst.Item(i, Colcfdd).ToString & "','"
-                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & FlxDst.Item(i, Colbgry) & "'," & DtoN(FlxDst.Item(i, Colrzrq).ToString) & "," & FlxDst.Item(i, Colsl).ToString & ",'" & FlxDst.Item(i, Coldw).ToString & "',"
-                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & FlxDst.Item(i, Coldj) & "," & FlxDst.Item(i, Colzcyz).ToString & "," & FlxDst.Item(i, Colljzj).ToString & "," & FlxDst.Item(i, Colzcjz).ToString & ","
-                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & FlxDst.Item(i, Coljczl) & ",'" & FlxDst.Item(i, Colzjff).ToString & "'," & FlxDst.Item(i, Colnx).ToString & "," & DtoN(FlxDst.Item(i, Coldjrq).ToString) & ",'"
-                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & FlxDst.Item(i, Coldjr) & "')"
+                CmdTxtFiledsVlaues = CmdTxtFiledsVlaues & "Values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15,@p16,@p17,@p18,@p19,@p20,@p21,@p22,@p23,@p24)"
                 CmdTxtUpdate = CmdTxtFiledsName & CmdTxtFiledsVlaues
             Else
                 CmdTxtUpdate = "Update dbo.As_zcMain Set "
                 CmdTxtUpdate = CmdTxtUpdate & "bh="
-                CmdTxtUpdate &= "'" & Trim(FlxDst.Item(i, Colbh).ToString) & "'"
+                CmdTxtUpdate &= "@p0"
                 CmdTxtUpdate = CmdTxtUpdate & ",mc="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colmc).ToString & "'"
+                CmdTxtUpdate &= "@p1"
                 CmdTxtUpdate = CmdTxtUpdate & ",xh="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colxh).ToString & "'"
+                CmdTxtUpdate &= "@p2"
                 CmdTxtUpdate = CmdTxtUpdate & ",zclb="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colzclb).ToString & "'"
+                CmdTxtUpdate &= "@p3"
                 CmdTxtUpdate = CmdTxtUpdate & ",gbbh="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colgbbh).ToString & "'"
+                CmdTxtUpdate &= "@p4"
                 CmdTxtUpdate = CmdTxtUpdate & ",xxpz="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colxxpz).ToString & "'"
+                CmdTxtUpdate &= "@p5"
                 CmdTxtUpdate = CmdTxtUpdate & ",sccj="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colsccj).ToString & "'"
+                CmdTxtUpdate &= "@p6"
                 CmdTxtUpdate = CmdTxtUpdate & ",ccrq="
-                CmdTxtUpdate &= DtoN(IIf(IsNothing(FlxDst.Item(i, Colccrq)), "", FlxDst.Item(i, Colccrq)).ToString)
+                CmdTxtUpdate &= "@p7"
                 CmdTxtUpdate = CmdTxtUpdate & ",zjfs="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colzjfs).ToString & "'"
+                CmdTxtUpdate &= "@p8"
                 CmdTxtUpdate = CmdTxtUpdate & ",sybm="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colsybm).ToString & "'"
+                CmdTxtUpdate &= "@p9"
                 CmdTxtUpdate = CmdTxtUpdate & ",syqk="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colsyqk).ToString & "'"
+                CmdTxtUpdate &= "@p10"
                 CmdTxtUpdate = CmdTxtUpdate & ",cfdd="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colcfdd).ToString & "'"
+                CmdTxtUpdate &= "@p11"
                 CmdTxtUpdate = CmdTxtUpdate & ",bgry="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colbgry).ToString & "'"
+                CmdTxtUpdate &= "@p12"
                 CmdTxtUpdate = CmdTxtUpdate & ",rzrq="
-                CmdTxtUpdate &= DtoN(FlxDst.Item(i, Colrzrq).ToString)
+                CmdTxtUpdate &= "@p13"
                 CmdTxtUpdate = CmdTxtUpdate & ",sl="
-                CmdTxtUpdate &= FlxDst.Item(i, Colsl).ToString
+                CmdTxtUpdate &= "@p14"
                 CmdTxtUpdate = CmdTxtUpdate & ",dw="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Coldw).ToString & "'"
+                CmdTxtUpdate &= "@p15"
                 CmdTxtUpdate = CmdTxtUpdate & ",dj="
-                CmdTxtUpdate &= FlxDst.Item(i, Coldj).ToString
+                CmdTxtUpdate &= "@p16"
                 CmdTxtUpdate = CmdTxtUpdate & ",zcyz="
-                CmdTxtUpdate &= FlxDst.Item(i, Colzcyz).ToString
+                CmdTxtUpdate &= "@p17"
                 CmdTxtUpdate = CmdTxtUpdate & ",ljzj="
-                CmdTxtUpdate &= FlxDst.Item(i, Colljzj).ToString
+                CmdTxtUpdate &= "@p18"
                 CmdTxtUpdate = CmdTxtUpdate & ",zcjz="
-                CmdTxtUpdate &= FlxDst.Item(i, Colzcjz).ToString
+                CmdTxtUpdate &= "@p19"
                 CmdTxtUpdate = CmdTxtUpdate & ",jczl="
-                CmdTxtUpdate &= FlxDst.Item(i, Coljczl).ToString
+                CmdTxtUpdate &= "@p20"
                 CmdTxtUpdate = CmdTxtUpdate & ",zjff="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Colzjff).ToString & "'"
+                CmdTxtUpdate &= "@p21"
                 CmdTxtUpdate = CmdTxtUpdate & ",nx="
-                CmdTxtUpdate &= FlxDst.Item(i, Colnx).ToString
+                CmdTxtUpdate &= "@p22"
                 CmdTxtUpdate = CmdTxtUpdate & ",djrq="
-                CmdTxtUpdate &= DtoN(FlxDst.Item(i, Coldjrq).ToString)
+                CmdTxtUpdate &= "@p23"
                 CmdTxtUpdate = CmdTxtUpdate & ",djr="
-                CmdTxtUpdate &= "'" & FlxDst.Item(i, Coldjr).ToString & "'"
-                CmdTxtUpdate &= " Where bh like '%" & Trim(FlxDst.Item(i, Colbh).ToString) & "%'"
+                CmdTxtUpdate &= "@p24"
+                CmdTxtUpdate &= " Where bh = @p0"
             End If
 
             MyTrans = MyCn.BeginTransaction
             CommitTrans = True
-            If ExecuteX(CmdTxtUpdate, False, 200, False, True, CurrentOpr + 1, MyTrans) < 0 Then GoTo CancelTrans
+            If ExecuteWithParams(CmdTxtUpdate, MyTrans, CmdArgs) < 0 Then GoTo CancelTrans
             MyTrans.Commit()
             CommitTrans = False
         Next
@@ -357,14 +355,14 @@ CancelTrans:
     Private Sub FlxDst_GetRowErrorInfo(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.GetErrorInfoEventArgs) Handles FlxDst.GetRowErrorInfo
         If FlxDst.Rows.Count > 1 And e.Row > 0 And e.Row = FlxDst.CursorCell.r1 Then
             If (Trim(FlxDst.Item(e.Row, Colbh)) = "") Or Not (FlxDst.Item(e.Row, Colbh).ToString.Contains(SelectX("SELECT  firstNO FROM As_BaseDefaultNO", Nothing, "", True, 0, 200, False, False, 3600).Rows(0)("firstNO"))) Then e.ErrorText = "شماره پلاک صحیح وارد گردد"
-            If (Trim(FlxDst.Item(e.Row, Colmc)) = "" Or SelectX("SELECT G.CatCode AS ID,G.GoodName AS zcmc  FROM Good G INNER JOIN GoodCategory GC ON G.CatCode = GC.CatCode WHERE catClassCode IN (2,3,6) and  GoodName ='" & FlxDst.Item(e.Row, Colmc).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "نام دارایی از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colzclb)) = "" Or SelectX("SELECT  zclb FROM As_BaseZclb  Where zclb ='" & FlxDst.Item(e.Row, Colzclb).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "طبقه دارایی از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colzjfs)) = "" Or SelectX("SELECT  zjfs FROM As_BaseZjfs   Where zjfs ='" & FlxDst.Item(e.Row, Colzjfs).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "نوع خرید از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colsybm)) = "" Or SelectX("SELECT D.DetailAccDesc AS sybm FROM dbo.A_DetailAccIdent D INNER JOIN dbo.A_DetailClass C ON D.DetailClass = C.ClassCode WHERE ClassType = 4 and  DetailAccDesc ='" & FlxDst.Item(e.Row, Colsybm).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "مرکز هزینه از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colsyqk)) = "" Or SelectX("SELECT * FROM  As_BaseSyqk WHERE  syqk ='" & FlxDst.Item(e.Row, Colsyqk).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "نوع مصرف از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colcfdd)) = "" Or SelectX("SELECT * FROM  As_BaseCfdd WHERE  Cfdd ='" & FlxDst.Item(e.Row, Colcfdd).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "مکان استقرار از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colbgry)) = "" Or SelectX("SELECT * FROM  As_BaseBgry WHERE  bgry ='" & FlxDst.Item(e.Row, Colbgry).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "جمعدار از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Coldw)) = "" Or SelectX("SELECT * FROM  As_BaseJldw WHERE  jldw ='" & FlxDst.Item(e.Row, Coldw).ToString & "'", Nothing, "", True, 0, 200, False, False, 3600).Rows.Count = 0) Then e.ErrorText = "واحد از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colmc)) = "" Or SelectWithParams("SELECT G.CatCode AS ID,G.GoodName AS zcmc  FROM Good G INNER JOIN GoodCategory GC ON G.CatCode = GC.CatCode WHERE catClassCode IN (2,3,6) and  GoodName = @p0", FlxDst.Item(e.Row, Colmc).ToString).Rows.Count = 0) Then e.ErrorText = "نام دارایی از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colzclb)) = "" Or SelectWithParams("SELECT  zclb FROM As_BaseZclb  Where zclb = @p0", FlxDst.Item(e.Row, Colzclb).ToString).Rows.Count = 0) Then e.ErrorText = "طبقه دارایی از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colzjfs)) = "" Or SelectWithParams("SELECT  zjfs FROM As_BaseZjfs   Where zjfs = @p0", FlxDst.Item(e.Row, Colzjfs).ToString).Rows.Count = 0) Then e.ErrorText = "نوع خرید از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colsybm)) = "" Or SelectWithParams("SELECT D.DetailAccDesc AS sybm FROM dbo.A_DetailAccIdent D INNER JOIN dbo.A_DetailClass C ON D.DetailClass = C.ClassCode WHERE ClassType = 4 and  DetailAccDesc = @p0", FlxDst.Item(e.Row, Colsybm).ToString).Rows.Count = 0) Then e.ErrorText = "مرکز هزینه از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colsyqk)) = "" Or SelectWithParams("SELECT * FROM  As_BaseSyqk WHERE  syqk = @p0", FlxDst.Item(e.Row, Colsyqk).ToString).Rows.Count = 0) Then e.ErrorText = "نوع مصرف از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colcfdd)) = "" Or SelectWithParams("SELECT * FROM  As_BaseCfdd WHERE  Cfdd = @p0", FlxDst.Item(e.Row, Colcfdd).ToString).Rows.Count = 0) Then e.ErrorText = "مکان استقرار از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colbgry)) = "" Or SelectWithParams("SELECT * FROM  As_BaseBgry WHERE  bgry = @p0", FlxDst.Item(e.Row, Colbgry).ToString).Rows.Count = 0) Then e.ErrorText = "جمعدار از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Coldw)) = "" Or SelectWithParams("SELECT * FROM  As_BaseJldw WHERE  jldw = @p0", FlxDst.Item(e.Row, Coldw).ToString).Rows.Count = 0) Then e.ErrorText = "واحد از لیست انتخاب گردد"
             If (Trim(FlxDst.Item(e.Row, Colzjff)) = "" Or (FlxDst.Item(e.Row, Colzjff) <> "بدون استهلاک" AndAlso FlxDst.Item(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso FlxDst.Item(e.Row, Colzjff) <> "روش استهلاک نزولي")) Then e.ErrorText = "روش استهلاک از لیست انتخاب گردد"
             If (Trim(FlxDst.Item(e.Row, Colrzrq)) = "" Or DtoN(FlxDst.Item(e.Row, Colrzrq)) < 0) Then e.ErrorText = "تاريخ بهره برداري صحیح وارد گردد"
             If (Trim(FlxDst.Item(e.Row, Colsl)) = "" Or Not IsInt(FlxDst.Item(e.Row, Colsl)) Or FlxDst.Item(e.Row, Colsl) = 0) Then e.ErrorText = "مقدار صحیح وارد گردد"
@@ -378,6 +376,28 @@ CancelTrans:
 
         End If
     End Sub
+
+    Private Function SelectWithParams(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
+        Using cmd As New SqlCommand(sql, MyCn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+            Next
+            Dim dt As New DataTable
+            Using da As New SqlDataAdapter(cmd)
+                da.Fill(dt)
+            End Using
+            Return dt
+        End Using
+    End Function
+
+    Private Function ExecuteWithParams(ByVal sql As String, ByVal tr As SqlTransaction, ByVal ParamArray values() As Object) As Integer
+        Using cmd As New SqlCommand(sql, MyCn, tr)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+            Next
+            Return cmd.ExecuteNonQuery()
+        End Using
+    End Function
 
     Private Sub TlbErrorCheck_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TlbErrorCheck.CheckedChanged
         FlxDst.ShowErrors = TlbErrorCheck.Checked
