@@ -366,9 +366,9 @@ tmpSelectErr:
         For mCounter = 1 To FlxDst.Rows.Count - 1
             ' Pink rows (no cost yet) are shown only and not saved, as the prompt above tells.
             If Val(FlxDst(mCounter, Colzcyz)) <= 0 Then Continue For
-            ' Substring match: any stored barcode that contains this one sends the row to the
-            ' UPDATE branch, whose WHERE clause then uses exact equality on @p30.
-            sql = "select * from As_zcMain where bh Like '%' + @p0 + '%'"
+            ' A stored barcode equal to this one sends the row to the UPDATE branch, whose WHERE
+            ' clause uses the same equality on @p30.
+            sql = "select * from As_zcMain where bh = @p0"
             drs = SelectWithParams(sql, Convert.ToString(FlxDst(mCounter, 1)))
             Dim sqlIns = ""
             Dim sqlVal = ""

@@ -470,9 +470,8 @@ LocalError:
         For i = 1 To FlxDst.Rows.Count - 1
 
             Dim AdoCh As DataTable
-            ' LIKE with wildcards on both sides is a substring match: an existing tag "10025"
-            ' makes a new tag "002" count as a duplicate.
-            Dim xstrSQL = "select * from As_zcMain where bh Like '%" & SqlText(FlxDst(i, 1)) & "%'"
+            ' Only an existing tag equal to this one counts as a duplicate.
+            Dim xstrSQL = "select * from As_zcMain where bh = '" & SqlText(FlxDst(i, 1)) & "'"
 
             AdoCh = SQLLib.SelectX(xstrSQL, Nothing, "", True, 0, 200, False, False, 3600)
             Dim tmpSQLString As String
@@ -853,7 +852,7 @@ SetErrorRow:
         Dim xcheck As String
         For _Row As Integer = 1 To FlxDst.Rows.Count - 1
 
-            Dim xstrSQL = "select * from As_zcMain where bh Like '%" & SqlText(FlxDst(_Row, Colbh)) & "%'"
+            Dim xstrSQL = "select * from As_zcMain where bh = '" & SqlText(FlxDst(_Row, Colbh)) & "'"
             Dim xAdoDt = SQLLib.SelectX(xstrSQL, Nothing, "", True, 0, 200, False, False, 3600)
             If xAdoDt.Rows.Count <> 0 Then
                 ' Assigned, not appended, so it replaces row numbers collected from earlier rows.
