@@ -4,7 +4,7 @@ Imports Xunit
 ' 014_Config ("پيكربندي"), rights given on the rights screen as the program then keeps them from the user who logs in.
 Public Class BuyConfigJobs3Tests
     ' On "تعيين حقوق دسترسي ..." for system 3 and user type TypeCode, operation Op's row given the rights of the boxes Checks, and posted.
-    Private Shared Sub Granted(ByVal TypeCode As Integer, ByVal Op As String, ByVal ParamArray Checks As String())
+    Friend Shared Sub Granted(ByVal TypeCode As Integer, ByVal Op As String, ByVal ParamArray Checks As String())
         AssetJobsTests.Screen("پيكربندي", "تعيين حقوق دسترسي ...", Sub(F)
             Dim Sys = AssetJobsTests.Box(Of ComboBox)(F, "dcmSystem"), Typ = AssetJobsTests.Box(Of ComboBox)(F, "dcmUserType")
             Sys.SelectedIndex = CType(Sys.DataSource, DataTable).Rows.Cast(Of DataRow).ToList.FindIndex(Function(R) CInt(R("syscode")) = 3)

@@ -247,6 +247,31 @@ Public Class MaliJobsTests
                          Select(Function(R) CStr(R(0) & " " & R(1) & " " & R(2))).ToArray())
         Return N
     End Function
+    ' A user whose type may only read "برگشت دفاتر قانوني" (given on the rights screen) is refused its take-back, and the posted vouchers keep their numbers.
+    <Fact>
+    Public Sub LegalBooksStayPostedForAUserWhoMayOnlyRead()
+        TwoVouchers()
+        Dim Posted = Numbers(Nos)
+        Dim Clean = "Delete From Z_UserAccess Where UserTypeCode = 95 Delete From Z_Usersys Where UserCode = 95 Delete From I_UserTypeInvAllow Where UserTypeCode = 95" &
+                    " Delete From Z_UserType Where UserTypeCode = 95 Delete From Z_Users Where UserCode = 95"
+        Try
+            Ui.Run(Sub() SQLLib.ExecuteX(Clean & " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (95, N'كاربر دفاتر', N'test95', N'')" &
+                                         " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 95, N'نوع دفاتر')" &
+                                         " Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 95, 95)" &
+                                         " Update I_UserTypeInvAllow Set AllowFlag = 1 Where SysCode = 3 And UserTypeCode = 95 And InvCode = 1"))
+            BuyConfigJobs3Tests.Granted(95, "4118", "chkRead")
+            Ui.Run(Sub() BuyConfigJobs3Tests.LoggedInAs("test95", ""))
+            FromRibbon("برگشت دفاتر قانوني", Sub(F) Assert.Equal({"شما اجازه دسترسي به اين قسمت را نداريد."}, Yes(Sub() CType(F, Mali.frmTotalDocBack).cmdBack.PerformClick())))
+            Assert.Equal(Posted, Numbers(Nos))
+        Finally
+            Ui.Run(Sub()
+                       InvAcc.DevTools.CloseConnection()
+                       TestDb.LoggedIn()
+                       SQLLib.ExecuteX(Clean)
+                   End Sub)
+            NoVouchers()
+        End Try
+    End Sub
     ' Two balanced vouchers of 1405/02/10-11 typed on "صدور سند" (sales on credit to 1001, then cash received), confirmed and posted to the books; their numbers.
     Private Shared Nos As Integer() = {}
     Private Shared Sub TwoVouchers()

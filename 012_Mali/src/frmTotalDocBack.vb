@@ -64,6 +64,11 @@ Friend Class frmTotalDocBack
 		Dim tRSTmp As DataTable
 		Dim Post As String
 		Dim Mssg As MsgBoxStyle
+		' Taking posted vouchers back out of the books changes them: reading the form is not enough.
+		If Not UserAcR.IsMod Then
+			eMsg(enmMssg.AccessDenied, MsgBoxStyle.OkOnly)
+			Exit Sub
+		End If
 		' Any runtime error jumps to cmdBack_Err, which shows the error message and then restores
 		' the cursor.
 		On Error GoTo cmdBack_Err
