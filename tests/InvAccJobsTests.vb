@@ -158,6 +158,22 @@ Public Class InvAccJobsTests
         SQLLib.ExecuteX("Delete From Good Where GoodCode = N'9131'")
     End Sub
 
+    ' A good whose name holds an apostrophe is saved, recalled by its code and saved again with its name changed.
+    <Fact>
+    Public Sub GoodWithAnApostropheInItsNameIsSavedAndEdited()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        GoodEntered("9134", "O'Brien", 1)
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim G = CType(F, frmGood)
+            G.GoodCode.Text = "9134"
+            Assert.Empty(Dialogs.Answering(Sub() Members.Invoke(G.GoodCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            Assert.Equal("O'Brien", G.GoodName.Text)
+            G.GoodName.Text = "O'Brien's"
+            Assert.Contains("عمليات ثبت به درستي انجام شد", Dialogs.Answering(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal("O'Brien's", CStr(TestDb.Scalar("Select GoodName From Good Where GoodCode = N'9134'")))
+    End Sub
+
     ' A new category typed in the categories grid is saved with its account; a category without a name and an unknown account are refused.
     <Fact>
     Public Sub NewCategoryIsSavedWithItsAccountAndOneWithoutNameOrWithAnUnknownAccountIsRefused()
