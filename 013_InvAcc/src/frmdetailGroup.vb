@@ -161,6 +161,13 @@ Friend Class frmdetailGroup
 	Public Sub pop_paste()
 		Dim Record As DataTable
         Dim Sql As String
+        If Operation = "Cut" And Not UserAcR.IsMod Then
+            MsgBox("اجازه اصلاح نداريد")
+            Exit Sub
+        ElseIf Operation <> "Cut" And Not UserAcR.IsWrite Then
+            MsgBox("اجازه نوشتن نداريد")
+            Exit Sub
+        End If
         IsClip = False
 		If Operation = "Cut" Then
             If currentNode.Name = "R0" Then
