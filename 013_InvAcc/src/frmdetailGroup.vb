@@ -179,7 +179,7 @@ Friend Class frmdetailGroup
                 Sql = "UPDATE A_detailGroup SET parentId=" & Mid(currentNode.Name, 2) & " WHERE groupId=" & Mid(ClipNode.Name, 2)
                 JMPub.SQLLib.ExecuteX(Sql, False, 200, False, True, 0, Nothing)
             End If
-            TreeView1.Nodes.RemoveAt(ClipNode.Index)
+            ClipNode.Remove()
         Else
             ' The target's GroupId is read here and becomes the parentId of the copied row.
             Record = JMPUB.SQLLib.useX("A_detailGroup", "groupId=" & Mid(currentNode.Name, 2), Nothing, "", 0, 200, False, 3600)
