@@ -1187,4 +1187,33 @@ Public Class SalaryJobsTests
                                                      End Sub, True)
         Assert.Equal({"81101 0.25 سهم پروژه"}, Lines("Select Ast, Div, Article From P_DocTashim Where Detail = 9991"))
     End Sub
+
+    ' A user whose type may only read the voucher split table (operation 103) is refused its save, and the row added is not stored.
+    <Fact>
+    Public Sub VoucherSplitRowIsRefusedWithoutTheWriteRight()
+        VoucherAccounts()
+        Dim Clean = "Delete From Z_UserAccess Where UserTypeCode = 98 Delete From Z_Usersys Where UserCode = 98 Delete From I_UserTypeInvAllow Where UserTypeCode = 98" &
+                    " Delete From Z_UserType Where UserTypeCode = 98 Delete From Z_Users Where UserCode = 98"
+        SQLLib.ExecuteX(Clean & " Delete From P_DocTashim Where Detail = 9991 Delete From A_DetailAccIdent Where DetailAccCode = 9991 Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9991, N'پروژه الف')" &
+                        " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (98, N'كاربر حقوق', N'test98', N'')" &
+                        " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 98, N'نوع حقوق') Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 98, 98)" &
+                        " Update I_UserTypeInvAllow Set AllowFlag = 1 Where SysCode = 3 And UserTypeCode = 98 And InvCode = 1" &
+                        " Insert Into Z_UserAccess (OpCode, SysCode, UserTypeCode, IsRead) Values (103, 3, 98, 1)")
+        Try
+            Ui.Run(Sub() BuyConfigJobs3Tests.LoggedInAs("test98", ""))
+            Assert.Equal({"شما اجازه ثبت نداريد."}, OnScreen("حقوق و دستمزد", "جدول تسهيم اسناد", Sub(F)
+                                                                                                    Dim G = CType(Box(F, "fgList"), C1.Win.C1FlexGrid.Classic.C1FlexGridClassic)
+                                                                                                    Click(F, "_Command1_3")
+                                                                                                    TypeCell(G, G.Rows - 1, 0, "9991")
+                                                                                                    TypeCell(G, G.Rows - 1, 2, "81101")
+                                                                                                    Click(F, "_Command1_1")
+                                                                                                End Sub).ToArray)
+        Finally
+            Ui.Run(Sub()
+                       TestDb.LoggedIn()
+                       SQLLib.ExecuteX(Clean)
+                   End Sub)
+        End Try
+        Assert.Empty(Lines("Select Ast From P_DocTashim Where Detail = 9991"))
+    End Sub
 End Class

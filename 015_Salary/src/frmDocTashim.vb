@@ -35,6 +35,10 @@ Friend Class frmDocTashim
             Case 0
                 Me.Close()
             Case 1
+                If Not UserAcR.IsWrite Then
+                    eMsg(enmMssg.MssgNotWriteErr, MsgBoxStyle.OkOnly)
+                    Exit Sub
+                End If
                 Save_Form()
             Case 2
                 Recovery_Form()
@@ -44,6 +48,10 @@ Friend Class frmDocTashim
                 fgList.TextMatrix(fgList.Row, clFlag) = "ADD"
                 fgList.Refresh()
             Case 4
+                If Not UserAcR.IsDel Then
+                    eMsg(enmMssg.MssgNotDelErr, MsgBoxStyle.OkOnly)
+                    Exit Sub
+                End If
                 ' The row is only hidden, not removed, so Save_Form still finds it by its DELETE
                 ' flag; a reload is what drops it.
                 fgList.RowHidden(fgList.Row) = True
