@@ -325,6 +325,39 @@ Public Class ZenriRiaJobs3Tests
         Assert.Equal({"123456" & "0000654321" & "940101" & "12" & "00001234" & "18" & "0000000003000" & Due & "0001234567"}, IO.File.ReadAllLines(Path))
     End Sub
 
+    ' مديريت فروش, "گزارش ریز فروش" over the working day: admin (a developer) finds the invoice's two lines; a user whose type is allowed centre 1 in the
+    ' warehouse system only (so he logs in there) and no sales centre finds none of them.
+    <Fact>
+    Public Sub SalesDetailsReportListsOnlyTheCentresAllowedToTheUser()
+        SuppliedAndInvoiced()
+        Dim Clean = "Delete From Z_Usersys Where UserCode = 93 Delete From I_UserTypeInvAllow Where UserTypeCode = 93 Delete From Z_UserType Where UserTypeCode = 93 Delete From Z_Users Where UserCode = 93"
+        Ui.Run(Sub() SQLLib.ExecuteX(Clean & " Insert Into Z_Users (UserCode, UserName, UserID, Password) Values (93, N'انباردار', N'test93', N'')" &
+                                     " Insert Into Z_UserType (SysCode, UserTypeCode, UserTypeDesc) Values (3, 93, N'انباردار') Insert Into Z_Usersys (SysCode, UserTypeCode, UserCode) Values (3, 93, 93)" &
+                                     " Update I_UserTypeInvAllow Set AllowFlag = 1 Where SysCode = 3 And UserTypeCode = 93 And InvCode = 1"))
+        Dim Details = Function(M As Form)
+                          Members.Field(M, "radPageView1").SelectedPage = Members.Field(M, "radPageViewPage4")
+                          CType(Members.Field(M, "jalnetixCalendar5"), JALNETIXCalendar).TextDate = Pub1.curDate
+                          CType(Members.Field(M, "jalnetixCalendar6"), JALNETIXCalendar).TextDate = Pub1.curDate
+                          Assert.Empty(Dialogs.Answering(Sub() J.Click(M, "btnOk")))
+                          Return Lines(Grid(M, "gridRptSalesDetails"), "InvCode", "GoodCode")
+                      End Function
+        J.Screen(Of FrmSalesManager)("مديريت فروش", Sub(M) Assert.Equal({"1 Z9401", "1 Z9402"}, Details(M).OrderBy(Function(X) X)))
+        Ui.Run(Sub()
+                   BuyConfigJobs3Tests.LoggedInAs("test93", "")
+                   Dim Main As New InvAcc.frmMain
+                   Try
+                       Dialogs.Answering(Sub() Main.Show())
+                       Main.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "پخش").Groups(0).Items.Cast(Of C1.Win.C1Ribbon.RibbonItem).Single(Function(I) I.Text = "مديريت فروش").PerformClick()
+                       Assert.Empty(Details(Main.MdiChildren.Single))
+                   Finally
+                       Main.Close()
+                       InvAcc.DevTools.CloseConnection()
+                       TestDb.LoggedIn()
+                       SQLLib.ExecuteX(Clean)
+                   End Try
+               End Sub)
+    End Sub
+
     ' گزارش فروش - موجودی - جوایز for 1405 (the year typed): each good's sales in this month's column (3 x Z9401, 2 x Z9402), no prizes.
     <Fact>
     Public Sub SalesStockAndPrizesReportSetsTheSalesInTheirMonth()

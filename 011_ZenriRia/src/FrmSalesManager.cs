@@ -444,7 +444,9 @@ and (f.StrDate between '" + jalnetixCalendar5.TextDate + "' and '" + jalnetixCal
             gridOkOrder.FrozenColumns = 1;
             gridOkOrder.FrozenColumns = 2;
             gridOkOrder.FrozenColumns = 3;
-            Utility.UserExistsInUsersFactSave = Convert.ToInt32(Pub1.MyUserCode);
+            // Above 0 only for a user kept in a list of users who see every centre in the sales report; no such list is kept, so the report takes
+            // the user's allowed centres.
+            Utility.UserExistsInUsersFactSave = 0;
             if (Pub1.RepPath == null)
                 Pub1.RepPath = "";
             string Server, DB, Uid, RepPath, RepServer, RepDB, RepUid, RepPwd;
