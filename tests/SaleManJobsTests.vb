@@ -25,7 +25,7 @@ Public Class SaleManJobsTests
     End Function
 
     ' ZenriRiaJobs3Tests' order of 9401 (3 x Z9401 for 3000, 2 x Z9402 for 4000 of supplier 9431) approved and invoiced in the sales manager, its sale delivery
-    ' (1803) made; the window's buttons list the approved order, the invoice's lines, the day's warehouse documents by type (the goods' receipt and the sale delivery), the sales by supplier, and no prize
+    ' (1803) made; the request button opens the customers' requests (FrmOrderTempHeader), the window's other buttons list the approved order, the invoice's lines, the day's warehouse documents by type (the goods' receipt and the sale delivery), the sales by supplier, and no prize
     ' given (the order earned none); a range before the day finds nothing in any of them.
     <Fact>
     Public Sub SalesManagerWindowsButtonsListTheDaysOrderInvoiceAndDelivery()
@@ -33,13 +33,15 @@ Public Class SaleManJobsTests
         InvAccCostingTests.FromRibbon(Of Inv.frmSaleMan)("مدیریت فروش",
             Sub(S)
                 Assert.Null(S.MdiParent)
-                Assert.Equal({"9401 7000"}, Report(S, "درخواست", {"DetailCode1", "SumPrice"}))
+                CType(Item(CType(Members.Field(S, "_C1Ribbon1"), C1.Win.C1Ribbon.C1Ribbon).Tabs.SelectMany(Function(T) T.Groups).SelectMany(Function(G) G.Items.Cast(Of C1.Win.C1Ribbon.RibbonItem)), "درخواست"), C1.Win.C1Ribbon.RibbonButton).PerformClick()
+                Assert.IsType(Of ZenriRia.DistributionSystem.Sales.FrmOrderTempHeader)(S.MdiChildren.Last)
+                S.MdiChildren.Last.Close()
                 Assert.Equal({"9401 7000"}, Report(S, "تایید درخواست", {"DetailCode1", "SumPrice"}))
                 Assert.Equal({"Z9401 3 3000", "Z9402 2 4000"}, Report(S, "گزارش تجمعی کالا", {"GoodCode", "Amount", "Price"}))
                 Assert.Equal({"1 101 1 20", "1 1803 1 5"}, Report(S, "گزارش اسناد انبار", {"InvCode", "TypeNo", "DocCount", "Amount"}))
                 Assert.Equal({"9431 7000 0"}, Report(S, "گزارش فروش تامين کنندگان در سطح فاکتور", {"SupplierID", "Price", "RetPrice"}))
                 Assert.Empty(Report(S, "گزارش جوایز و تخیفات", {"PromotionID"}))
-                For Each B In {"درخواست", "گزارش تجمعی کالا", "گزارش اسناد انبار", "گزارش فروش تامين کنندگان در سطح فاکتور", "گزارش جوایز و تخیفات"}
+                For Each B In {"تایید درخواست", "گزارش تجمعی کالا", "گزارش اسناد انبار", "گزارش فروش تامين کنندگان در سطح فاکتور", "گزارش جوایز و تخیفات"}
                     Assert.Empty(Report(S, B, New String() {}, "1405/01/01", "1405/01/02"))
                 Next
             End Sub, "انبار")

@@ -7,7 +7,7 @@ Public Class frmSaleMan
     ''' independent copies.
     ''' </summary>
     Private Sub TlbReq_Click(sender As Object, e As EventArgs) Handles TlbReq.Click
-        Dim Frm As New ZenriRia.DistributionSystem.Sales.FrmOrderOKHeader
+        Dim Frm As New ZenriRia.DistributionSystem.Sales.FrmOrderTempHeader
         Frm.MdiParent = Me
         Frm.Show()
     End Sub
