@@ -257,7 +257,7 @@ LocalError:
         On Error GoTo LocalError
         For i As Integer = 1 To FlxDst.Rows.Count - 1
             Dim SqlStr As String = "select * from As_zcMain where bh = @p0"
-            Dim RequestDT As DataTable = SelectWithParams(SqlStr, Convert.ToString(FlxDst.Item(i, 1)))
+            Dim RequestDT As DataTable = DevTools.ParamSelect(SqlStr, Nothing, Convert.ToString(FlxDst.Item(i, 1)))
 
             Dim CmdTxtFiledsName As String = ""
             Dim CmdTxtFiledsVlaues As String = ""
@@ -326,7 +326,7 @@ LocalError:
 
             MyTrans = MyCn.BeginTransaction
             CommitTrans = True
-            If ExecuteWithParams(CmdTxtUpdate, MyTrans, CmdArgs) < 0 Then GoTo CancelTrans
+            If DevTools.ParamCommand(CmdTxtUpdate, MyTrans, CmdArgs).ExecuteNonQuery() < 0 Then GoTo CancelTrans
             MyTrans.Commit()
             CommitTrans = False
         Next
@@ -355,14 +355,14 @@ CancelTrans:
     Private Sub FlxDst_GetRowErrorInfo(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.GetErrorInfoEventArgs) Handles FlxDst.GetRowErrorInfo
         If FlxDst.Rows.Count > 1 And e.Row > 0 And e.Row = FlxDst.CursorCell.r1 Then
             If (Trim(FlxDst.Item(e.Row, Colbh)) = "") Or Not (FlxDst.Item(e.Row, Colbh).ToString.Contains(SelectX("SELECT  firstNO FROM As_BaseDefaultNO", Nothing, "", True, 0, 200, False, False, 3600).Rows(0)("firstNO"))) Then e.ErrorText = "شماره پلاک صحیح وارد گردد"
-            If (Trim(FlxDst.Item(e.Row, Colmc)) = "" Or SelectWithParams("SELECT G.CatCode AS ID,G.GoodName AS zcmc  FROM Good G INNER JOIN GoodCategory GC ON G.CatCode = GC.CatCode WHERE catClassCode IN (2,3,6) and  GoodName = @p0", FlxDst.Item(e.Row, Colmc).ToString).Rows.Count = 0) Then e.ErrorText = "نام دارایی از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colzclb)) = "" Or SelectWithParams("SELECT  zclb FROM As_BaseZclb  Where zclb = @p0", FlxDst.Item(e.Row, Colzclb).ToString).Rows.Count = 0) Then e.ErrorText = "طبقه دارایی از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colzjfs)) = "" Or SelectWithParams("SELECT  zjfs FROM As_BaseZjfs   Where zjfs = @p0", FlxDst.Item(e.Row, Colzjfs).ToString).Rows.Count = 0) Then e.ErrorText = "نوع خرید از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colsybm)) = "" Or SelectWithParams("SELECT D.DetailAccDesc AS sybm FROM dbo.A_DetailAccIdent D INNER JOIN dbo.A_DetailClass C ON D.DetailClass = C.ClassCode WHERE ClassType = 4 and  DetailAccDesc = @p0", FlxDst.Item(e.Row, Colsybm).ToString).Rows.Count = 0) Then e.ErrorText = "مرکز هزینه از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colsyqk)) = "" Or SelectWithParams("SELECT * FROM  As_BaseSyqk WHERE  syqk = @p0", FlxDst.Item(e.Row, Colsyqk).ToString).Rows.Count = 0) Then e.ErrorText = "نوع مصرف از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colcfdd)) = "" Or SelectWithParams("SELECT * FROM  As_BaseCfdd WHERE  Cfdd = @p0", FlxDst.Item(e.Row, Colcfdd).ToString).Rows.Count = 0) Then e.ErrorText = "مکان استقرار از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Colbgry)) = "" Or SelectWithParams("SELECT * FROM  As_BaseBgry WHERE  bgry = @p0", FlxDst.Item(e.Row, Colbgry).ToString).Rows.Count = 0) Then e.ErrorText = "جمعدار از لیست انتخاب گردد"
-            If (Trim(FlxDst.Item(e.Row, Coldw)) = "" Or SelectWithParams("SELECT * FROM  As_BaseJldw WHERE  jldw = @p0", FlxDst.Item(e.Row, Coldw).ToString).Rows.Count = 0) Then e.ErrorText = "واحد از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colmc)) = "" Or DevTools.ParamSelect("SELECT G.CatCode AS ID,G.GoodName AS zcmc  FROM Good G INNER JOIN GoodCategory GC ON G.CatCode = GC.CatCode WHERE catClassCode IN (2,3,6) and  GoodName = @p0", Nothing, FlxDst.Item(e.Row, Colmc).ToString).Rows.Count = 0) Then e.ErrorText = "نام دارایی از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colzclb)) = "" Or DevTools.ParamSelect("SELECT  zclb FROM As_BaseZclb  Where zclb = @p0", Nothing, FlxDst.Item(e.Row, Colzclb).ToString).Rows.Count = 0) Then e.ErrorText = "طبقه دارایی از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colzjfs)) = "" Or DevTools.ParamSelect("SELECT  zjfs FROM As_BaseZjfs   Where zjfs = @p0", Nothing, FlxDst.Item(e.Row, Colzjfs).ToString).Rows.Count = 0) Then e.ErrorText = "نوع خرید از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colsybm)) = "" Or DevTools.ParamSelect("SELECT D.DetailAccDesc AS sybm FROM dbo.A_DetailAccIdent D INNER JOIN dbo.A_DetailClass C ON D.DetailClass = C.ClassCode WHERE ClassType = 4 and  DetailAccDesc = @p0", Nothing, FlxDst.Item(e.Row, Colsybm).ToString).Rows.Count = 0) Then e.ErrorText = "مرکز هزینه از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colsyqk)) = "" Or DevTools.ParamSelect("SELECT * FROM  As_BaseSyqk WHERE  syqk = @p0", Nothing, FlxDst.Item(e.Row, Colsyqk).ToString).Rows.Count = 0) Then e.ErrorText = "نوع مصرف از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colcfdd)) = "" Or DevTools.ParamSelect("SELECT * FROM  As_BaseCfdd WHERE  Cfdd = @p0", Nothing, FlxDst.Item(e.Row, Colcfdd).ToString).Rows.Count = 0) Then e.ErrorText = "مکان استقرار از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Colbgry)) = "" Or DevTools.ParamSelect("SELECT * FROM  As_BaseBgry WHERE  bgry = @p0", Nothing, FlxDst.Item(e.Row, Colbgry).ToString).Rows.Count = 0) Then e.ErrorText = "جمعدار از لیست انتخاب گردد"
+            If (Trim(FlxDst.Item(e.Row, Coldw)) = "" Or DevTools.ParamSelect("SELECT * FROM  As_BaseJldw WHERE  jldw = @p0", Nothing, FlxDst.Item(e.Row, Coldw).ToString).Rows.Count = 0) Then e.ErrorText = "واحد از لیست انتخاب گردد"
             If (Trim(FlxDst.Item(e.Row, Colzjff)) = "" Or (FlxDst.Item(e.Row, Colzjff) <> "بدون استهلاک" AndAlso FlxDst.Item(e.Row, Colzjff) <> "روش خط مستقيم (خط مستقيم)" AndAlso FlxDst.Item(e.Row, Colzjff) <> "روش استهلاک نزولي")) Then e.ErrorText = "روش استهلاک از لیست انتخاب گردد"
             If (Trim(FlxDst.Item(e.Row, Colrzrq)) = "" Or DtoN(FlxDst.Item(e.Row, Colrzrq)) < 0) Then e.ErrorText = "تاريخ بهره برداري صحیح وارد گردد"
             If (Trim(FlxDst.Item(e.Row, Colsl)) = "" Or Not IsInt(FlxDst.Item(e.Row, Colsl)) Or FlxDst.Item(e.Row, Colsl) = 0) Then e.ErrorText = "مقدار صحیح وارد گردد"
@@ -376,28 +376,6 @@ CancelTrans:
 
         End If
     End Sub
-
-    Private Function SelectWithParams(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
-        Using cmd As New SqlCommand(sql, MyCn)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
-            Next
-            Dim dt As New DataTable
-            Using da As New SqlDataAdapter(cmd)
-                da.Fill(dt)
-            End Using
-            Return dt
-        End Using
-    End Function
-
-    Private Function ExecuteWithParams(ByVal sql As String, ByVal tr As SqlTransaction, ByVal ParamArray values() As Object) As Integer
-        Using cmd As New SqlCommand(sql, MyCn, tr)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
-            Next
-            Return cmd.ExecuteNonQuery()
-        End Using
-    End Function
 
     Private Sub TlbErrorCheck_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TlbErrorCheck.CheckedChanged
         FlxDst.ShowErrors = TlbErrorCheck.Checked

@@ -1528,7 +1528,7 @@ Err_:
         End Try
     End Function
 
-    Private Function ParamCommand(ByVal Sql As String, ByVal Trans As IDbTransaction, ByVal Values() As Object) As SqlCommand
+    Friend Function ParamCommand(ByVal Sql As String, ByVal Trans As IDbTransaction, ByVal Values() As Object) As SqlCommand
         ParamCommand = New SqlCommand(Sql, Pub1.MyCn, CType(Trans, SqlTransaction))
         For i As Integer = 0 To Values.Length - 1
             ParamCommand.Parameters.AddWithValue("@p" & i, If(Values(i), DBNull.Value))
