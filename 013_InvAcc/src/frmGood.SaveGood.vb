@@ -323,10 +323,8 @@ Partial Friend Class frmGood
         End With
         Dim dtGoodCompInfo As DataTable = DevTools.ParamSelect("SELECT  * FROM GoodCompInfo WHERE GoodCode = @p0", Nothing, GoodCode.Text)
         If dtGoodCompInfo.Rows.Count <> 0 Then
-            Cmd = New SqlCommand("", MyCn)
-            sql = " DELETE FROM GoodCompInfo WHERE GoodCode = " & SqlParam(Cmd, GoodCode.Text)
-            Cmd.CommandText = sql
-            ErrCount = Cmd.ExecuteNonQuery()
+            sql = " DELETE FROM GoodCompInfo WHERE GoodCode = @p0"
+            ErrCount = DevTools.ParamCommand(sql, Nothing, {GoodCode.Text}).ExecuteNonQuery()
             If ErrCount < 0 Then
                 GoTo L1
             End If

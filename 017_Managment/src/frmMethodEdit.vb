@@ -294,7 +294,6 @@ Friend Class frmMethodEdit
         Dim RSi As DataTable
         Dim Node As System.Windows.Forms.TreeNode
         Dim Tr As SqlTransaction
-        Dim Cmd As SqlCommand
         Dim TrStep As Short = 1
         On Error GoTo SaveErr
         If Not UserAcR.IsWrite Then
@@ -352,11 +351,8 @@ Friend Class frmMethodEdit
                     If Not fgMethodDetail.RowHidden(i) Then
                         If Trim(fgMethodDetail.TextMatrix(i, clCode)) <> "" Or Trim(fgMethodDetail.TextMatrix(i, clDesc1)) <> "" Or Trim(fgMethodDetail.TextMatrix(i, clSort)) <> "" Or Trim(fgMethodDetail.TextMatrix(i, clDesc2)) <> "" Then
                             '  3- Step
-                            s = "INSERT DetailMethod(GCode,MCode,Sort,Col1) Values('" & GCode.Text & "',@MCode,@Sort,'" & Replace(fgMethodDetail.TextMatrix(i, clDesc2), "'", "''") & "')"
-                            Cmd = New SqlCommand(s, Pub1.MyCn, Tr)
-                            Cmd.Parameters.AddWithValue("@MCode", CInt(fgMethodDetail.TextMatrix(i, clCode)))
-                            Cmd.Parameters.AddWithValue("@Sort", CInt(fgMethodDetail.TextMatrix(i, clSort)))
-                            If Cmd.ExecuteNonQuery() < 0 Then
+                            s = "INSERT DetailMethod(GCode,MCode,Sort,Col1) Values('" & GCode.Text & "',@p0,@p1,'" & Replace(fgMethodDetail.TextMatrix(i, clDesc2), "'", "''") & "')"
+                            If DevTools.ParamCommand(s, Tr, {CInt(fgMethodDetail.TextMatrix(i, clCode)), CInt(fgMethodDetail.TextMatrix(i, clSort))}).ExecuteNonQuery() < 0 Then
                                 SQLLib.PushErr(".نميتواند ريز اطلاعات را تغيير دهد999", TrStep + 1)
                                 GoTo RollBckSave
                             End If
@@ -426,11 +422,8 @@ Friend Class frmMethodEdit
                     If Not fgMethodDetail.RowHidden(i) Then
                         If Trim(fgMethodDetail.TextMatrix(i, clCode)) <> "" Or Trim(fgMethodDetail.TextMatrix(i, clDesc1)) <> "" Or Trim(fgMethodDetail.TextMatrix(i, clSort)) <> "" Or Trim(fgMethodDetail.TextMatrix(i, clDesc2)) <> "" Then
                             ' 3- Step
-                            s = "INSERT DetailMethod(GCode,MCode,Sort,Col1) Values('" & GCode.Text & "',@MCode,@Sort,'" & Replace(fgMethodDetail.TextMatrix(i, clDesc2), "'", "''") & "')"
-                            Cmd = New SqlCommand(s, Pub1.MyCn, Tr)
-                            Cmd.Parameters.AddWithValue("@MCode", CInt(fgMethodDetail.TextMatrix(i, clCode)))
-                            Cmd.Parameters.AddWithValue("@Sort", CInt(fgMethodDetail.TextMatrix(i, clSort)))
-                            If Cmd.ExecuteNonQuery() < 0 Then
+                            s = "INSERT DetailMethod(GCode,MCode,Sort,Col1) Values('" & GCode.Text & "',@p0,@p1,'" & Replace(fgMethodDetail.TextMatrix(i, clDesc2), "'", "''") & "')"
+                            If DevTools.ParamCommand(s, Tr, {CInt(fgMethodDetail.TextMatrix(i, clCode)), CInt(fgMethodDetail.TextMatrix(i, clSort))}).ExecuteNonQuery() < 0 Then
                                 SQLLib.PushErr(".نميتواند ريز اطلاعات را تغيير دهد22", TrStep + 1)
                                 GoTo RollBckSave
                             End If

@@ -62,18 +62,14 @@ ExitProc:
 		Dim stm As String 'Statement
 		Dim mDetailCode2 As String
 		Dim Dt As DataTable
-		Dim Cmd As SqlCommand
 		
 		mDetailCode2 = ""
 		stm = "SELECT RPI.ReceiveNo,idStatus FROM dbo.R_RPStatus RPS " & "INNER JOIN dbo.RecPayItem RPI ON RPS.idRP = RPI.idRP " & "INNER JOIN dbo.RecPayType RPT ON RPS.RPID = RPT.RPID AND RPS.RPCode = RPT.RPCode " & "INNER JOIN dbo.R_StatusChange RSC ON RPS.DevID = RSC.DevID AND TStatus= StatusCode " & "WHERE RPI.BaseType IS NOT NULL AND SUFlag = 1 AND idStatus =" & Me.fgList.get_TextMatrix(Me.fgList.Rows - 1, 7)
 		Dt = SQLLib.SelectX(stm)
 		If Dt.Rows.Count > 0 Then
 			stm = "update dbo.RecPayItem set BaseType = NULL ,BaseTypeNo = NULL ,BaseYear = NULL ,BaseNo= NULL  "
-			stm = stm & " where " & " FinancYear = @FinancYear AND " & "devID = " & PF.DeviceType.SelectedValue & " AND " & "ReceiveNo = @ReceiveNo"
-			Cmd = New SqlCommand(stm, JMPUB.Pub1.MyCn, OwnTrans)
-			Cmd.Parameters.AddWithValue("@FinancYear", PF.FinancYear.Text)
-			Cmd.Parameters.AddWithValue("@ReceiveNo", CDbl(PF.ReceiveNo.Text))
-			If Cmd.ExecuteNonQuery() < 0 Then
+			stm = stm & " where " & " FinancYear = @p0 AND " & "devID = " & PF.DeviceType.SelectedValue & " AND " & "ReceiveNo = @p1"
+			If DevTools.ParamCommand(stm, OwnTrans, {PF.FinancYear.Text, CDbl(PF.ReceiveNo.Text)}).ExecuteNonQuery() < 0 Then
 				Exit Function
 			End If
 		End If
@@ -109,11 +105,8 @@ ExitProc:
 		Else
 			stm = stm & " , DetailCode2 = " & mDetailCode2
 		End If
-		stm = stm & " where " & " FinancYear = @FinancYear AND " & "devID = " & PF.DeviceType.SelectedValue & " AND " & "ReceiveNo = @ReceiveNo"
-		Cmd = New SqlCommand(stm, JMPUB.Pub1.MyCn, OwnTrans)
-		Cmd.Parameters.AddWithValue("@FinancYear", PF.FinancYear.Text)
-		Cmd.Parameters.AddWithValue("@ReceiveNo", CDbl(PF.ReceiveNo.Text))
-		If Cmd.ExecuteNonQuery() < 0 Then
+		stm = stm & " where " & " FinancYear = @p0 AND " & "devID = " & PF.DeviceType.SelectedValue & " AND " & "ReceiveNo = @p1"
+		If DevTools.ParamCommand(stm, OwnTrans, {PF.FinancYear.Text, CDbl(PF.ReceiveNo.Text)}).ExecuteNonQuery() < 0 Then
 			Exit Function
 		End If
 		'********************************
