@@ -57,6 +57,44 @@ Public Class InvSaleJobs4Tests
         Assert.Equal({"9401 Z9401 1 1000", "9401 Z9402 1 2000", "9402 Z9401 2 1000", "9402 Z9402 1 2000"},
                      Rows("Select f.DetailCode1, i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 12 And f.DetailCode1 In (9401, 9402) Order By f.DetailCode1, i.GoodCode"))
     End Sub
+    ' Automatic invoices paused (frmFactAuto): Pause clicked while the events are pumped on the first pending row stops before that
+    ' row is sent; Calculate again goes on from it and issues its invoice.
+    <Fact>
+    Public Sub AutomaticInvoicePausedOnItsRowIsIssuedOnTheNextRun()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim Y = Pub1.curDate.Substring(0, 4)
+                   Dim No = CInt(TestDb.Scalar("Select IsNull(Max(RDBaseNo), 0) + 1 From GRDBHeader Where TypeNo = 1801 And FinancYear = N'" & Y & "'"))
+                   SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc) Values (9421, N'خريدار مكث')" &
+                                   " Insert Into Good (GoodCode, GoodName, SaleFee) Values (N'Z9421', N'كالاي مكث', 1500)" &
+                                   " Insert Into GRDBHeader (TypeNo, FinancYear, RDBaseNo, BaseDate, StrDate, DetailCode1, InvCode, CompFlag, UserCode) Values (1801, N'" & Y & "', " & No & ", " & Pub1.curDateN & ", N'" & Pub1.curDate & "', 9421, 1, 0, 1)" &
+                                   " Insert Into GoodRDBase (TypeNo, FinancYear, RDBaseNo, ItemRow, GoodCode, Amount) Values (1801, N'" & Y & "', " & No & ", 1, N'Z9421', 2)")
+               End Sub)
+        Dim Paused As List(Of String) = Nothing, Resumed As List(Of String) = Nothing
+        MainTests.FromRibbon("فروش", "صدور فاکتور",
+                             Sub(F)
+                                 Dim A = CType(F, Sale.frmFactAuto)
+                                 Dialogs.Answering(Of Sale.frmCustomBaseSearchNested)(Sub() A.cmdLoadData.PerformClick(),
+                                                                                     Sub(S)
+                                                                                         S.DetailCode1.Text = "" : S.CmdFilter.PerformClick()
+                                                                                         For I = 1 To S.fgList.Rows - 1
+                                                                                             S.fgList.set_TextMatrix(I, 1, CStr(S.fgList.get_IsSubtotal(I) AndAlso S.fgList.get_TextMatrix(I, 8) = "خريدار مكث"))
+                                                                                         Next
+                                                                                         S.cmdOk.PerformClick()
+                                                                                     End Sub)
+                                 Assert.Equal(2, A.flxGRDB.Rows)
+                                 ' the user's click on Pause waits in the queue until the loop pumps the events
+                                 Paused = Dialogs.Answering(Sub()
+                                                                A.BeginInvoke(Sub() A.cmdPause.PerformClick())
+                                                                A.cmdCalculate.PerformClick()
+                                                            End Sub)
+                                 Resumed = Dialogs.Answering(Sub() A.cmdCalculate.PerformClick())
+                             End Sub)
+        Assert.Equal({"صدور فاکتور متوقف شد"}, Paused.Select(Function(T) T.Trim))
+        Assert.Equal({"صدور فاکتور انجام شد"}, Resumed.Select(Function(T) T.Trim))
+        Assert.Equal({"9421 Z9421 2 1500"},
+                     Rows("Select f.DetailCode1, i.GoodCode, i.Amount, i.Fee From Fact f Join FactItem1 i On i.TypeNo = f.TypeNo And i.FinancYear = f.FinancYear And i.FactNo = f.FactNo Where f.TypeNo = 12 And f.DetailCode1 = 9421"))
+    End Sub
     ' Locations (frmLocationUpdate): a receipt's two lines are listed by its number, the store's locations beside them; a line placed by
     ' double-click on a location and saved keeps it, and the location's stock shows the amount.
     <Fact>

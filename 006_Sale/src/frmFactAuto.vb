@@ -109,7 +109,7 @@ Friend Class frmFactAuto
                     .Cell(CellPropertySettings.flexcpBackColor, I, 0, I, .Cols - 1) = clrRunTime
                     .RowData(I) = clrRunTime
                     If Not .RowIsVisible(I) Then .TopRow = I
-                    If PauseCalculate Then Exit For
+                    If PauseCalculate Then .Cell(CellPropertySettings.flexcpBackColor, I, 0, I, .Cols - 1) = clrReset : .RowData(I) = Nothing : CalculateI = I : Exit For
                     ' Arguments in procedure order: idGRDB (col 13), system code, user code, col
                     ' 7, current date, col 5, 1 when col 6 reads "دارد" else 0, then cols 9, 11
                     ' and 12. Literal indices are used here, so keep them in step with the cl*
