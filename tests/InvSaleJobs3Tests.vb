@@ -139,14 +139,16 @@ Public Class InvSaleJobs3Tests
                              End Sub)
     End Sub
     ' A receipt's picture (frmRecPay_new's scan button opens 006 frmScanMain): a picture file loaded for a saved receipt is stored
-    ' in R_RPPhoto and shown again when the screen reopens; scanning stops at the TWAIN source manager (twain_32.dll, a Windows DLL).
+    ' in R_RPPhoto and shown again when the screen reopens; the open dialog cancelled loads nothing, and a file that is no picture
+    ' (picked under "All files") is refused on the error list; scanning stops at the TWAIN source manager (twain_32.dll, a Windows DLL).
     <Fact>
     Public Sub ReceiptPictureLoadedFromAFileIsStoredAndScanningFindsNoSourceManager()
-        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3-receipt.png")
+        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3-receipt.png"), Txt = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3-receipt.txt")
         Using B As New Bitmap(40, 20)
             B.SetPixel(3, 4, Color.Red)
             B.Save(Pic, Imaging.ImageFormat.Png)
         End Using
+        IO.File.WriteAllText(Txt, "no picture")
         Ui.Run(Sub()
                    TestDb.LoggedIn()
                    SQLLib.ExecuteX("Delete From R_RPPhoto Where idRP In (Select idRP From RecPay Where ReceiveNo = 9195) Delete From RecPay Where ReceiveNo = 9195")
@@ -164,11 +166,29 @@ Public Class InvSaleJobs3Tests
                                   End Function
                        Dim S = Scan()
                        Assert.Null(C(S, "RecImage").Image)
-                       Assert.Equal({"بارگداری و دخیره انجام شد"}, Dialogs.Answering(Of Form)(Sub() C(S, "CmdLoadFrom").PerformClick(),
-                                                                                               Sub(D)
-                                                                                                   C(S, "CommonDialog1Open").FileName = Pic
-                                                                                                   D.Close()
-                                                                                               End Sub))
+                       ' the file typed into the open dialog and opened (Nothing: the dialog cancelled); the messages and error lines shown
+                       Dim Loaded = Function(Path As String) As List(Of String)
+                                        Dim Errs As New List(Of String), Dlg = C(S, "CommonDialog1Open")
+                                        Return Dialogs.Answering(Of Form)(Sub() C(S, "CmdLoadFrom").PerformClick(),
+                                                                          Sub(D)
+                                                                              Dim L = D.Controls.Find("lstErrors", True)
+                                                                              If L.Length > 0 Then
+                                                                                  Errs.AddRange(CType(L(0), ListBox).Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                                                  D.Close()
+                                                                              ElseIf Path Is Nothing Then
+                                                                                  CType(SalaryJobsTests.Own(Dlg, "cancelButton"), Button).PerformClick()
+                                                                              Else
+                                                                                  CType(SalaryJobsTests.Own(Dlg, "fileNameComboBox"), Control).Text = Path
+                                                                                  CType(SalaryJobsTests.Own(Dlg, "openSaveButton"), Button).PerformClick()
+                                                                              End If
+                                                                          End Sub).Concat(Errs).ToList()
+                                    End Function
+                       Assert.Equal({"بارگداری و دخیره انجام شد"}, Loaded(Pic))
+                       Assert.Empty(Loaded(Nothing))
+                       Dim Refused = Loaded(Txt)
+                       Assert.Contains(Refused, Function(M) M.StartsWith("Error: "))
+                       Assert.DoesNotContain("بارگداری و دخیره انجام شد", Refused)
+                       Assert.Equal("40x20", C(S, "RecImage").Image.Width & "x" & C(S, "RecImage").Image.Height)
                        ' turned a quarter and saved as shown
                        C(S, "Cmdrotateright").PerformClick()
                        Assert.Equal({"بارگداری و دخیره انجام شد"}, Dialogs.Answering(Sub() C(S, "CmdSave").PerformClick()))

@@ -226,7 +226,7 @@ Friend Class frmScanMain
                            "JPEG file (*.jpg)|*.jpg|" & _
                            "PNG file (*.png)|*.png|" & _
                            "GIF file (*.gif)|*.gif"
-            .ShowDialog()
+            If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
             fPath = .FileName
         End With
 
@@ -234,7 +234,13 @@ Friend Class frmScanMain
             Return
         End If
 
-        RecImage.Image = System.Drawing.Image.FromFile(fPath)
+        Try
+            RecImage.Image = System.Drawing.Image.FromFile(fPath)
+        Catch ex As Exception
+            PushErr("Error: " & ex.Message)
+            QueryErrors()
+            Return
+        End Try
 
         ' With no record (-1) the file is only displayed, not stored.
         If Not _idRP = -1 Then
