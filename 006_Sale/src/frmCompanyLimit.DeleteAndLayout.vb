@@ -44,6 +44,7 @@ Partial Friend Class frmCompanyLimit
 
         Dim n As Integer
         Dim str As String
+        Dim Tran As SqlClient.SqlTransaction
 
         If UserAcR.IsDel = False Then
             str = "اجازه حذف نداريد"
@@ -66,15 +67,18 @@ Partial Friend Class frmCompanyLimit
         ' applies its own IsNumeric guard and returns False in that case.
         If isDetailCodeValid(CompanyCode.Text) And isDetailAccExist(CompanyCode.Text) Then
 
-            ' The CompanyPersonIdent row is removed before the a_detailAccIdent row. The code is
+            ' The CompanyPersonIdent row is removed before the a_detailAccIdent row, in one
+            ' transaction, so a failed second delete keeps the first. The code is
             ' put into both statements unquoted, so it must already be numeric.
+            Tran = JMPUB.Pub1.MyCn.BeginTransaction
             str = "delete from CompanyPersonIdent where companyCode = " & CompanyCode.Text
-            n = JMPUB.SQLLib.ExecuteX(str)
+            n = JMPUB.SQLLib.ExecuteX(str, False, 200, False, True, 0, Tran)
             If n < 0 Then Err.Raise(vbObjectError + 1, , JMPUB.SQLLib.SqlErrorDesc)
 
             str = "delete from a_detailAccIdent where detailAccCode = " & CompanyCode.Text
-            n = JMPUB.SQLLib.ExecuteX(str)
+            n = JMPUB.SQLLib.ExecuteX(str, False, 200, False, True, 0, Tran)
             If n < 0 Then Err.Raise(vbObjectError + 1, , JMPUB.SQLLib.SqlErrorDesc)
+            Tran.Commit()
 
 
             ' n holds only the row count from the second delete.
@@ -97,11 +101,13 @@ err_:
                 JMPUB.Message.Msg(str, MsgBoxStyle.OkOnly)
             Case 3426
             Case Else
+                If Not Tran Is Nothing AndAlso Not Tran.Connection Is Nothing Then Tran.Rollback()
                 JMPUB.Message.Msg(Err.Description, MsgBoxStyle.OkOnly)
                 Exit Sub
         End Select
         ' For 3200 and 3426, execution continues after the failing statement. A failed delete
-        ' raises its SQL error text, which the Case Else above shows before stopping.
+        ' raises its SQL error text, which the Case Else above shows, after rolling both deletes
+        ' back, before stopping.
         Resume Next
     End Sub
 
