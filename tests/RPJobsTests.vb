@@ -354,8 +354,10 @@ Public Class RPJobsTests
             Dim R = Enumerable.Range(1, F.fgList.Rows - 1).Single(Function(I) F.fgList.TextMatrix(I, 1) = "940501")
             Assert.Equal("4100000", F.fgList.TextMatrix(R, 3))
             Typed(F.fgList, R, 5, "1")
+            Typed(F.fgList, R, 4, "1405/10/07")
         End Sub)
         Assert.True(CBool(TestDb.Scalar("Select BankDif From RecPay Where DevID = 1 And CheqNo = 940501")))
+        Assert.Equal("1405/10/07:" & DateConvert.DtoN("1405/10/07"), String.Join(":", SQLLib.SelectX("Select BankDifDateStr, BankDifDate From RecPay Where DevID = 1 And CheqNo = 940501").Rows(0).ItemArray))
     End Sub
 
     <Fact>

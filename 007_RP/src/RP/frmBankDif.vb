@@ -96,6 +96,11 @@ Friend Class frmBankDif
                     End If
                 End If
 
+            ElseIf eventArgs.Col = clBankDate Then
+                ' The bank date is kept as typed and as its day number, as frmBankDiffNew keeps it.
+                DevTools.ParamExec("update RecPay set BankDifDateStr = @p0 , BankDifDate = @p1 where FinancYear = @p2 and DevID = @p3 and ReceiveNo = @p4", _
+                                   .get_TextMatrix(eventArgs.Row, clBankDate), DateConvert.DtoN(.get_TextMatrix(eventArgs.Row, clBankDate)), _
+                                   .get_TextMatrix(eventArgs.Row, clFinancYear), CInt(.get_TextMatrix(eventArgs.Row, clDevID)), CInt(.get_TextMatrix(eventArgs.Row, clReceiveNo)))
             End If
         End With
     End Sub
