@@ -581,10 +581,11 @@ Public Class RPJobsTests
         Assert.Equal({"1:7700000", "برگشت خورد"}, States)
     End Sub
 
-    ' The cheque printer's settings: a font size saved is what the settings show when opened again (the first size is put back after).
+    ' The cheque printer's settings: a font size saved is what the settings show when opened again (the first size is put back after),
+    ' and a filler saved fills the unused amount boxes at once.
     <Fact>
     Public Sub ChequeSettingsKeepTheFontSizeSaved()
-        Dim Seen As New List(Of Integer), Opened = 0, First = -1
+        Dim Seen As New List(Of Integer), Opened = 0, First = -1, Fillers As New List(Of String), FirstChar = ""
         FromRibbon("پرداخت", 0, Sub(G)
             Dim F = CType(G, RP.frmRecPay_new)
             F.StrCheqDate.Text = "1405/10/20"
@@ -595,14 +596,17 @@ Public Class RPJobsTests
                         Dim P = CType(D, RP.FrmCheqPrint)
                         P.BeginInvoke(Sub()
                                           Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                          Fillers.Add(CType(Members.Field(P, "la15"), Label).Text)
                                           Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                          Fillers.Add(CType(Members.Field(P, "la15"), Label).Text)
                                           P.Close()
                                       End Sub)
                     ElseIf TypeOf D Is RP.frmCheqSetting Then
-                        Dim Size = CType(Members.Field(D, "CMB_Size"), ComboBox)
+                        Dim Size = CType(Members.Field(D, "CMB_Size"), ComboBox), Filler = CType(Members.Field(D, "TXT_Char"), TextBox)
                         Opened += 1
                         Seen.Add(Size.SelectedIndex)
                         If Opened = 1 Then First = Size.SelectedIndex : Size.SelectedIndex = If(First = 1, 2, 1) Else Size.SelectedIndex = First
+                        If Opened = 1 Then FirstChar = Filler.Text : Filler.Text = If(FirstChar = "*", "+", "*") Else Filler.Text = FirstChar
                         D.BeginInvoke(Sub() CType(Members.Field(D, "BTN_Save"), Button).PerformClick())
                     End If
                 End Sub)
@@ -610,6 +614,7 @@ Public Class RPJobsTests
             F.Close()
         End Sub)
         Assert.Equal({First, If(First = 1, 2, 1)}, Seen)
+        Assert.Equal({If(FirstChar = "*", "+", "*"), FirstChar}, Fillers)
     End Sub
 
     ' The subsidiary ledger (frmAccObservView) as the trial balance's subsidiary tab opens it on its focused account: a receipt's line and its sums.

@@ -323,10 +323,11 @@ Public Class FrmCheqPrint
         Dim st As New frmCheqSetting
         If st.ShowDialog() = Windows.Forms.DialogResult.OK Then
             SetFontNumber(GetStyleNumber)
-            ' After the settings dialog returns OK, fonts, words and slashes are rebuilt. The
-            ' amount digit boxes keep their earlier filler until the amount next changes.
+            ' After the settings dialog returns OK, fonts, words, the amount digit boxes' filler
+            ' and slashes are rebuilt.
             SetFont(GetStyle)
             GetAmountString()
+            SetNumberAmountFieldStyle()
             VajhCharSupport()
         End If
     End Sub
