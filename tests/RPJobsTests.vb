@@ -375,6 +375,8 @@ Public Class RPJobsTests
             Assert.Empty(Shown(Sub() F.cmdRet.PerformClick()))
             Dim R = Enumerable.Range(0, F.EqGrid.RowCount).Single(Function(I) Convert.ToString(F.EqGrid.GetRowCellValue(I, "Number")) = "940602")
             Assert.Equal(5000000D - 700000 - 300000, CDec(F.EqGrid.GetRowCellValue(R, "Man")))
+            ' The period's remain: its debits less its credits.
+            Assert.Equal(Tools.PriceFormat(Enumerable.Range(0, F.EqGrid.RowCount).Sum(Function(I) CDec(F.EqGrid.GetRowCellValue(I, "Bedeh")) - CDec(F.EqGrid.GetRowCellValue(I, "Bestan")))), F.txtManSum.Text)
             F.EqGrid.SetRowCellValue(R, "BankDiff", True)
             F.EqGrid.SetRowCellValue(R, "BankDate", "1405/11/05")
             Assert.Equal({"آيا مطمئن هستيد؟", "اطلاعات ثبت شد"}, Shown(Sub() F.cmdSave.PerformClick()))

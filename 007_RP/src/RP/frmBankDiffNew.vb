@@ -219,7 +219,7 @@ BadError:
                 txtBedehSum.Text = PriceFormat(bedeh_i + bedehbi_t)
                 ' Credit totals are shown as absolute values.
                 txtBestanSum.Text = PriceFormat(Math.Abs(bestan_i + Bestane_i))
-                txtManSum.Text = PriceFormat(bedeh_i + bedehbi_t + (bestan_i + Bestane_i)) : ChangeSum = False
+                txtManSum.Text = PriceFormat(bedeh_i + bedehbi_t - (bestan_i + Bestane_i)) : ChangeSum = False
             End If
 
             txtBedehSumT.Text = PriceFormat(bedehbi_t)
