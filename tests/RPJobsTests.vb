@@ -619,7 +619,7 @@ Public Class RPJobsTests
         Assert.Equal({If(FirstChar = "*", "+", "*"), FirstChar}, Fillers)
     End Sub
 
-    ' The subsidiary ledger (frmAccObservView) as the trial balance's subsidiary tab opens it on its focused account: a receipt's line and its sums.
+    ' The subsidiary ledger (frmAccObservView) as the trial balance's subsidiary tab opens it on its focused account: a receipt's line, its sums and the side of its balance.
     <Fact>
     Public Sub SubsidiaryLedgerFromTheTrialBalanceListsTheReceiptsLine()
         Seeded()
@@ -658,14 +658,21 @@ Public Class RPJobsTests
                                For R = 0 To B.RowCount - 1
                                    Lines.Add(Convert.ToString(B.GetRowCellValue(R, "ArticleDesc")) & ":" & Convert.ToString(B.GetRowCellValue(R, "CredPrice")))
                                Next
-                               Lines.Add(L.SumCredPrice.Text)
+                               Lines.Add(L.SumCredPrice.Text & " " & L.txtrs.Text)
+                               L.Close()
+                           End Sub))
+                       ' The cash account's ledger (receipts only) shows its balance on the debit side.
+                       V.FocusedRowHandle = Enumerable.Range(0, V.RowCount).Single(Function(R) Convert.ToString(V.GetRowCellValue(R, "AccCode")) = "11101")
+                       Lines.AddRange(Dialogs.Answering(Of RP.frmAccObservView)(Sub() O.BtnAstBook.PerformClick(),
+                           Sub(L)
+                               Lines.Add(L.txtrs.Text)
                                L.Close()
                            End Sub))
                    Finally
                        M.Close()
                    End Try
                End Sub)
-        Assert.Equal({"خدمات پشتيباني:440000", "440,000"}, Lines)
+        Assert.Equal({"خدمات پشتيباني:440000", "440,000 بس", "بد"}, Lines)
     End Sub
 
     ' A received cheque deleted from its screen (toolbar "حذف", confirmed) leaves no voucher, rows or status behind.
