@@ -353,7 +353,7 @@ ErrL:
             DetailDesc1.Visible = True
         End If
 
-        If Not IsDBNull(rs.Rows(0).Item("BaseType")) And rs.Rows(0).Item("BaseType") <> 0 Then
+        If Not IsDBNull(rs.Rows(0).Item("BaseType")) AndAlso rs.Rows(0).Item("BaseType") <> 0 Then
             lblBaseTitle.Text = Trim(rs.Rows(0).Item("TypeDsc"))
             lblBaseTitle.Visible = True
             txtBaseYear.Visible = True
