@@ -2,7 +2,8 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand, a source typed.
+' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand, a source typed,
+' a group of sources with a code that is no number.
 Public Class RPJobs3Tests
     Private Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
@@ -141,6 +142,24 @@ Public Class RPJobs3Tests
             InvSaleJobsTests.Confirming(Sub() F.cmdDel.PerformClick())
         End Sub)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From RecPayType Where RPID = 9811")))
+    End Sub
+
+    ' A group of sources typed with a code that is no number (Enter pressed in its box): Save says it could not, the screen goes on and nothing
+    ' is saved.
+    <Fact>
+    Public Sub GroupOfSourcesWithACodeThatIsNoNumberIsNotSaved()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        RPJobsTests.FromRibbon("معرفي گروه منابع مصارف", 0, Sub(G)
+            Dim F = CType(G, RP.frmSUseGroup)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.txtGroupCode.Text = "98a"
+            Assert.Empty(RPJobsTests.Shown(Sub() Members.Invoke(F, "txtGroupCode_KeyDown", F.txtGroupCode, New KeyEventArgs(Keys.Enter))))
+            F.txtParentCode.Text = "1"
+            Members.Invoke(F, "txtParentCode_KeyDown", F.txtParentCode, New KeyEventArgs(Keys.Enter))
+            F.txtRPGroupDsc.Text = "گروه آزمون كد"
+            Assert.Equal({"err ocured"}, RPJobsTests.Shown(Sub() F.cmdSave.PerformClick()))
+        End Sub)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From R_RpGroup Where grpDesc = N'گروه آزمون كد'")))
     End Sub
 
     Private Shared Function Lines0(ByVal T As DataTable, ParamArray Cols() As String) As String

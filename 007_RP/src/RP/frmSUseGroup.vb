@@ -102,7 +102,7 @@ Err1:
     Private Sub GroupCode_Valid()
         Dim rvGroup As BindingSource
         GroupCode = Trim(txtGroupCode.Text)
-        If Len(txtGroupCode.Text) = 0 Then Exit Sub
+        If Len(txtGroupCode.Text) = 0 OrElse Not Integer.TryParse(GroupCode, 0) Then Exit Sub
         rvGroup = New BindingSource()
         rvGroup.DataSource = JMPUB.SQLLib.UseX("R_vwRPGroup")
 
@@ -317,6 +317,7 @@ Err1:
         End If
         ' cmdSave stays disabled from here on, including when the write fails.
         cmdSave.Enabled = False
+        On Error GoTo Err1
 
         JMPUB.Pub1.cond = "grpCode = " & Str(CDbl(txtGroupCode.Text))
         rs = New DataView(JMPUB.SQLLib.UseX("R_RpGroup", JMPUB.Pub1.cond))
