@@ -3,7 +3,7 @@ Imports InvAcc
 Imports Xunit
 
 ' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand, a source typed,
-' a group of sources with a code that is no number.
+' a group of sources with a code that is no number, a cheque collected on a second status-change window.
 Public Class RPJobs3Tests
     Private Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
@@ -160,6 +160,41 @@ Public Class RPJobs3Tests
             Assert.Equal({"err ocured"}, RPJobsTests.Shown(Sub() F.cmdSave.PerformClick()))
         End Sub)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From R_RpGroup Where grpDesc = N'گروه آزمون كد'")))
+    End Sub
+
+    ' A received cheque listed on two windows of "تغيير وضعيت دريافتي": collected on the second, then refused on the first, whose error list
+    ' (with its details) says once that the change is gone: the second window's success left no such error behind.
+    <Fact>
+    Public Sub ChequeCollectedOnASecondStatusWindowIsRefusedOnTheFirstWithItsOwnErrors()
+        RPJobsTests.Seeded()
+        RPJobsTests.ChequeReceived("980301", 800000)
+        RPJobsTests.FromRibbon("تغيير وضعيت دريافتي", 0, Sub(G)
+            Dim Listed = Sub(S As RP.frmStatusChange)
+                             S.txtCheqNo.Text = "980301"
+                             Assert.Empty(RPJobsTests.Shown(Sub() S.cmdLoad.PerformClick()))
+                             Assert.Empty(RPJobsTests.Shown(Sub() S.cnb1.PerformClick()))
+                             Assert.Equal(2, S.fgList2.Rows)
+                         End Sub
+            Dim F = CType(G, RP.frmStatusChange)
+            Dim M = CType(F.MdiParent, frmMain)
+            Dim Btn = M.C1Ribbon1.Tabs.Cast(Of C1.Win.C1Ribbon.RibbonTab).Single(Function(T) T.Text = "دريافت و پرداخت").Groups(0).Items.
+                      Cast(Of C1.Win.C1Ribbon.RibbonItem).First(Function(I) I.Text = "تغيير وضعيت دريافتي")
+            Assert.Empty(Dialogs.Answering(Sub() Btn.PerformClick()))
+            Dim Second = CType(M.MdiChildren.Single(Function(X) X IsNot F), RP.frmStatusChange)
+            Listed(F)
+            Listed(Second)
+            Assert.Equal({"اتمام عملیات"}, RPJobsTests.Shown(Sub() Second.cmdOk.PerformClick()))
+            Assert.Equal(2, F.fgList2.Rows)
+            Dim Errs As New List(Of String)
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() F.cmdOk.PerformClick(), Sub(D)
+                                                                                   Members.Invoke(D, "Details_Click", D, EventArgs.Empty)
+                                                                                   Errs.AddRange(CType(D.Controls.Find("lstErrors", True)(0), ListBox).Items.Cast(Of Object).Select(Function(O) CStr(O)))
+                                                                                   D.Close()
+                                                                               End Sub))
+            Assert.Contains("cmdOk: Can Not Save ! ", Errs)
+            Assert.Single(Errs, "CmdSave: این تغییر وضعیت موجود نیست! ")
+        End Sub)
+        Assert.Equal(2, CInt(TestDb.Scalar("Select lastStatus From RecPay Where DevID = 2 And CheqNo = 980301")))
     End Sub
 
     Private Shared Function Lines0(ByVal T As DataTable, ParamArray Cols() As String) As String

@@ -216,11 +216,13 @@ Friend Class frmStatusChange
 
         ' Check That Recpay Exist
 
-        Sqlstr = "RecPay"
-        rs = UseX(Sqlstr, "idRP = " & idRP & " And lastStatus = " & FStatus.SelectedValue)
-        If rs.Rows.Count = 0 Then
-            Call PushErr("CmdSave: این تغییر وضعیت موجود نیست! ", hPTR)
-        End If
+        Sqlstr = "Select * From RecPay Where FinancYear = @p0 And DevID = @p1 And ReceiveNo = @p2 And lastStatus = @p3"
+        For rCnt = 1 To fgList2.Rows - 1
+            rs = DevTools.ParamSelect(Sqlstr, Nothing, fgList2.get_TextMatrix(rCnt, cl2FinancYear), DeviceType.SelectedValue, fgList2.get_TextMatrix(rCnt, cl2ReceiveNo), FStatus.SelectedValue)
+            If rs.Rows.Count = 0 Then
+                Call PushErr("CmdSave: این تغییر وضعیت موجود نیست! ", hPTR)
+            End If
+        Next
 
         ' Begin transaction
 
