@@ -34,6 +34,78 @@ Public Class BuyConfigJobs2Tests
         ' The two circulars would otherwise be in force for the sales tests that run later.
         Ui.Run(Sub() SQLLib.ExecuteX("Delete From GoodAward Where AId >= " & (Id - 1) & " Delete From GoodAwardH Where AId >= " & (Id - 1)))
     End Sub
+    ' A circular of three goods copied as new ("ثبت مشابه"), its first good deleted before the copy and its second after it: the copy is saved
+    ' with the third good alone, and the circular it was copied from keeps all three (purchase and sales award circulars); likewise a credit circular
+    ' copied from a purchase circular.
+    <Fact>
+    Public Sub CircularCopiedAsNewWithGoodsDeletedKeepsItsSource()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into GoodCategory (CatCode, CatName) Select 11, N'محصولات' Where Not Exists (Select 1 From GoodCategory Where CatCode = 11)" &
+                                   " Delete From Good Where GoodCode In (N'1101', N'1102', N'1103') Delete From GoodGroup Where GID = 95" &
+                                   " Insert Into GoodGroup (GID, GCode, GName, Capacity) Values (95, N'95', N'تامين كننده آزمون', 1)" &
+                                   " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'1101', N'محصول الف', 11, 95) Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'1102', N'محصول ب', 11, 95)" &
+                                   " Insert Into Good (GoodCode, GoodName, CatCode, GID) Values (N'1103', N'محصول ج', 11, 95)")
+               End Sub)
+        AssetJobsTests.Screen("خريد", "بخشنامه جايزه تعدادي خريد", Sub(F)
+            Dim C = CType(F, Buy.frmBCircular)
+            CopiedAsNew("BGoodAward", C.FlexDetail, C.FlexGood, C.ToolStripNew, C.ToolStripSimNew, C.ToolStripSave, C.mskTodate,
+                        Sub(R)
+                            C.FlexDetail.Row = R : C.FlexDetail.Col = 2
+                            Members.Invoke(C.FlexDetail, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                        End Sub)
+            ' The source (purchase circular 1, as the fresh database numbers it) copied twice as a credit circular, its first good deleted from
+            ' the second copy: the first credit circular, also number 1, keeps its three goods.
+            C.TlbLoad.PerformClick()
+            C.txtAId.Text = "1"
+            Members.Invoke(C.txtAId, "OnLostFocus", EventArgs.Empty)
+            For Each K In {1, 2}
+                C.ToolStripcredit.PerformClick()
+                Dim W = Application.OpenForms.OfType(Of Buy.frmBCircularWithCredit).Single
+                Try
+                    If K = 2 Then
+                        W.FlexDetail.Row = 1 : W.FlexDetail.Col = 2
+                        Members.Invoke(W.FlexDetail, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                    End If
+                    Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() W.ToolStripSave.PerformClick()))
+                Finally
+                    W.Close()
+                End Try
+            Next
+            Assert.Equal("1101 | 1102 | 1103", BuyConfigJobsTests.Rows("Select GoodCode From BGoodCredit Where AId = 1 Order By GoodCode"))
+            Assert.Equal("1102 | 1103", BuyConfigJobsTests.Rows("Select GoodCode From BGoodCredit Where AId = 2 Order By GoodCode"))
+        End Sub)
+        AssetJobsTests.Screen("خريد", "بخشنامه جايزه تعدادي فروش", Sub(F)
+            Dim C = CType(F, Buy.frmCircular)
+            C.Inv.SelectedIndex = 0
+            CopiedAsNew("GoodAward", C.FlexDetail, C.FlexGood, C.ToolStripNew, C.ToolStripSimNew, C.ToolStripSave, C.mskTodate,
+                        Sub(R)
+                            C.FlexDetail.Select(R, 0, R, C.FlexDetail.Cols - 1)
+                            Members.Invoke(C.FlexDetail, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                        End Sub)
+        End Sub)
+    End Sub
+    Private Shared Sub CopiedAsNew(ByVal Table As String, ByVal Detail As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, ByVal Goods As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic,
+                                   ByVal NewBtn As ToolStripButton, ByVal SimNew As ToolStripButton, ByVal Save As ToolStripButton, ByVal ToDate As Control, ByVal Delete As Action(Of Integer))
+        NewBtn.PerformClick()
+        For Each Code In {"1101", "1102", "1103"}
+            Goods.Row = Enumerable.Range(Goods.FixedRows, Goods.Rows - Goods.FixedRows).Single(Function(X) CStr(Goods(X, 0)) = Code)
+            Members.Invoke(Goods, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            BuyConfigJobsTests.Typed(Detail, Detail.Rows - 1, 2, "10")
+            BuyConfigJobsTests.Typed(Detail, Detail.Rows - 1, 3, "1")
+        Next
+        ToDate.Text = "1405/12/29"
+        Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() Save.PerformClick()))
+        Dim Source = CInt(TestDb.Scalar("Select Max(AId) From " & Table & "H"))
+        Assert.Equal({"1101", "1102", "1103"}, Enumerable.Range(1, Detail.Rows - 1).Select(Function(R) Detail.get_TextMatrix(R, 1)).ToArray)
+        Delete(1)
+        SimNew.PerformClick()
+        Delete(2)
+        ToDate.Text = "1405/12/29"
+        Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() Save.PerformClick()))
+        Assert.Equal("1101 | 1102 | 1103", BuyConfigJobsTests.Rows("Select GoodCode From " & Table & " Where AId = " & Source & " Order By GoodCode"))
+        Assert.Equal("1103", BuyConfigJobsTests.Rows("Select GoodCode From " & Table & " Where AId = " & (Source + 1) & " Order By GoodCode"))
+    End Sub
     ' A user type added to system 1's list (its code then closed to typing), renamed, then deleted with the Delete key; a type code given twice is refused on leaving the row.
     <Fact>
     Public Sub UserTypeIsAddedRenamedAndDeleted()

@@ -497,7 +497,8 @@ RollBackLabel:
         mskindate.Text = curDate
         mskFromdate.Text = curDate
         For i = 1 To FlexDetail.Rows - 1
-            FlexDetail.TextMatrix(i, ClFlag) = "ADD"
+            If FlexDetail.TextMatrix(i, ClFlag) <> "DELETE" Then FlexDetail.TextMatrix(i, ClFlag) = "ADD"
+            FlexDetail.TextMatrix(i, ClAId) = ""
         Next
         txtAref.Text = ""
         mskTodate.Text = ""

@@ -123,7 +123,7 @@ Friend Class frmBCircularWithCredit
       FlexDetail.AddItem("")
       For c As Integer = Grid.FixedCols To Grid.Cols - 1
 
-        ' gcount and gaward start at 0, and every row is flagged ADD so Save_Form inserts it.
+        ' gcount and gaward start at 0, and every row is flagged ADD without its source AId so Save_Form inserts it.
         Select Case c
           Case 2
             FlexDetail(r, c) = 0
@@ -131,6 +131,8 @@ Friend Class frmBCircularWithCredit
             FlexDetail(r, c) = 0
           Case 4
             FlexDetail(r, c) = "ADD"
+          Case 5
+            FlexDetail(r, c) = ""
           Case Else
             FlexDetail(r, c) = Grid(r, c)
         End Select
@@ -776,7 +778,8 @@ termerr:
   End Sub
 
   ''' <summary>
-  ''' Keeps the items and flags every row ADD, so saving stores them under a new id.
+  ''' Keeps the items and flags them ADD without their AId, so saving stores them under a new id; a
+  ''' row deleted before the copy stays deleted.
   ''' </summary>
   Private Sub ToolStripSimNew_Click(sender As Object, e As EventArgs) Handles ToolStripSimNew.Click
     Dim i As Integer
@@ -788,7 +791,8 @@ termerr:
     mskindate.Text = Pub1.curDate
     mskFromdate.Text = Pub1.curDate
     For i = 1 To FlexDetail.Rows - 1
-      FlexDetail.TextMatrix(i, ClFlag) = "ADD"
+      If FlexDetail.TextMatrix(i, ClFlag) <> "DELETE" Then FlexDetail.TextMatrix(i, ClFlag) = "ADD"
+      FlexDetail.TextMatrix(i, ClAId) = ""
 
     Next
     txtAref.Text = ""

@@ -621,8 +621,8 @@ ErrHand:
     End Sub
 
     ''' <summary>
-    ''' Keeps the current detail rows and flags them all ADD, so Save inserts them as copies under a
-    ''' new id.
+    ''' Keeps the current detail rows and flags them ADD without their AId, so Save inserts them as
+    ''' copies under a new id; a row deleted before the copy stays deleted.
     ''' </summary>
     Private Sub ToolStripSimNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSimNew.Click
         If Not UserAcR.IsWrite Then
@@ -632,7 +632,8 @@ ErrHand:
             mskindate.Text = Pub1.curDate
             mskFromdate.Text = Pub1.curDate
             For id = 1 To FlexDetail.Rows - 1
-                FlexDetail.TextMatrix(id, 4) = "ADD"
+                If FlexDetail.TextMatrix(id, 4) <> "DELETE" Then FlexDetail.TextMatrix(id, 4) = "ADD"
+                FlexDetail.TextMatrix(id, ClAId) = ""
             Next
             txtAref.Text = ""
             mskTodate.Text = ""
