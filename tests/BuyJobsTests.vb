@@ -67,4 +67,26 @@ Public Class BuyJobsTests
             Assert.Contains(Enumerable.Range(0, Img.Width).Select(Function(X) Img.GetPixel(X, Img.Height \ 2).GetBrightness), Function(L) L < 0.2)
         End Sub)
     End Sub
+    ' The barcode list sorted by its good code column (header clicked twice, descending): each row keeps the barcode of its own good.
+    <Fact>
+    Public Sub BarcodeListSortedKeepsEachGoodsBarcode()
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into GoodPicture (GoodCode, Pictures) Values (N'9801', 0x89504E47) Insert Into GoodPicture (GoodCode, Pictures) Values (N'9802', 0x89504E47)"))
+        AssetJobsTests.Screen("خريد", "فهرست باركد كالا", Sub(F)
+            AssetJobsTests.Box(Of DevExpress.XtraEditors.CheckedComboBoxEdit)(F, "chkProvider").EditValue = "98"
+            Assert.Empty(AssetJobsTests.Shown(Sub() AssetJobsTests.Click(F, "cmdRefresh")))
+            Dim T = AssetJobsTests.Box(Of DevExpress.XtraGrid.GridControl)(F, "MGrid").Controls.OfType(Of DataGridView).First
+            Dim Col = Function(Caption As String) T.Columns.Cast(Of DataGridViewColumn).Single(Function(C) C.HeaderText = Caption).Index
+            Dim Codes = Function() Enumerable.Range(0, T.Rows.Count).Where(Function(R) Not T.Rows(R).IsNewRow).ToDictionary(Function(R) CStr(T.Rows(R).Cells(Col("کدکالا")).Value),
+                                                                                   Function(R) String.Concat(Enumerable.Range(0, 150).Select(Function(X) If(CType(T.Rows(R).Cells(Col("بارکد")).Value, Drawing.Bitmap).GetPixel(X, 75).GetBrightness < 0.5, "1", "0"))))
+            Dim Unsorted = Codes()
+            Assert.NotEqual(Unsorted("9801"), Unsorted("9802"))
+            For Each K In {1, 2}
+                Members.Invoke(T, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(Col("کدکالا"), -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+            Next
+            Assert.Equal("9802", CStr(T.Rows(0).Cells(Col("کدکالا")).Value))
+            Dim Sorted = Codes()
+            Assert.Equal(Unsorted("9801"), Sorted("9801"))
+            Assert.Equal(Unsorted("9802"), Sorted("9802"))
+        End Sub)
+    End Sub
 End Class

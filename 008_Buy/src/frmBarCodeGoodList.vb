@@ -54,7 +54,7 @@ Partial Friend Class frmBarCodeGoodList
 
     Private Function GetQRCodeImage(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView, ByVal listRowSourceIndex As Integer) As Object
 
-        Dim code As String = view.GetRowCellDisplayText(listRowSourceIndex, "GoodCode")
+        Dim code As String = view.GetListSourceRowCellValue(listRowSourceIndex, "GoodCode")
         ' One hidden control is reused for every row, so its text must be set right before each
         ' drawing.
         BrCodeControl.Text = code
