@@ -108,6 +108,23 @@ Public Class ZenriRiaJobs3Tests
             End Sub)
     End Sub
 
+    ' گزارش تاخیر و تعجیل, 2% a month for delay, for an invoice issued ten days ago with no credit days (its date moved back, as the days passing
+    ' leave it) and nothing received: its 7000 owed is ten days late, 10 / 30 * 2% * 7000.
+    <Fact>
+    Public Sub DelayReportChargesAnOverdueInvoice()
+        NoReceipt()
+        Dim No = J.Invoiced()
+        Ui.Run(Sub() SQLLib.ExecuteX("Update Fact Set FactDate = FactDate - 10, StrDate = N'" & DateConvert.NtoD(Pub1.curDateN - 10) & "' Where TypeNo = 12 And DetailCode1 = 9401"))
+        J.Screen(Of ZenriRia.DistributionSystem.Reports.Commercial.FrmRptSalesPayment)("گزارش تاخیر و تعجیل",
+            Sub(R)
+                CType(Members.Field(R, "startdate"), JALNETIXCalendar).TextDate = DateConvert.NtoD(Pub1.curDateN - 10)
+                CType(Members.Field(R, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(R, "txtTakhir"), Control).Text = "2"
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(R, "btnOk")))
+                Assert.Equal({No & " 1 7000 -10 46.67"}, Lines(CType(Members.Field(R, "gridBasket"), Janus.Windows.GridEX.GridEX), "FactNo", "typeid", "MandehPrice", "Creditdays", "CalAmount"))
+            End Sub)
+    End Sub
+
     ' گزارش اهداف مراکز for this month of 1405: centre 1's goals (2,600,000 of sales and 1,300,000 collected in a month of 30 days, by the day over 26 days; entered
     ' as data, no screen keeps them) against today's invoice of 7000 and the 3000 received on it.
     <Fact>

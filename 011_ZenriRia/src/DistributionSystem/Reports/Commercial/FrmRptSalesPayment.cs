@@ -149,14 +149,14 @@ namespace ZenriRia.DistributionSystem.Reports.Commercial
                     }
                     else if (dt.Rows[i]["typeid"].ToString() == "1")
                     {
-                        // Desc1 is overwritten here with NDate - FactDate + old Desc1, and the
-                        // lines below read the new value. Because of this, Creditdays always comes
-                        // out equal to the original Desc1, so reordering these statements changes
-                        // the results.
-                        dt.Rows[i]["Desc1"] = int.Parse(dt.Rows[i]["NDate"].ToString()) - int.Parse(dt.Rows[i]["FactDate"].ToString()) +
-                            int.Parse(dt.Rows[i]["Desc1"].ToString());
+                        // Creditdays is due date (invoice date plus the allowed Desc1 days) minus
+                        // NDate, taken before Desc1 is overwritten with NDate - FactDate + old
+                        // Desc1, which the lines below read. An overdue invoice gets a negative
+                        // value.
                         dt.Rows[i]["Creditdays"] = -1 * (int.Parse(dt.Rows[i]["NDate"].ToString()) -
                             int.Parse(dt.Rows[i]["FactDate"].ToString()) - int.Parse(dt.Rows[i]["Desc1"].ToString()));
+                        dt.Rows[i]["Desc1"] = int.Parse(dt.Rows[i]["NDate"].ToString()) - int.Parse(dt.Rows[i]["FactDate"].ToString()) +
+                            int.Parse(dt.Rows[i]["Desc1"].ToString());
                         if (ChkNoCheq.Checked)
                         {
                             // With the checkbox on, an open invoice gets a notional check date of
