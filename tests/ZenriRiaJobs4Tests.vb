@@ -108,4 +108,34 @@ Public Class ZenriRiaJobs4Tests
             End Sub)
         Assert.Equal({"Z9401 1 3"}, J.Rows("Select GoodCode, LTrim(RTrim(PCode)), PGroupID From S_ProhibitGoodSale Where GoodCode Like N'Z94%'"))
     End Sub
+
+    ' Sale bans of Z9401 and Z9402 to centre 1, listed for today, Z9402's cancelled (ابطال): "برگشت ابطال همه" brings it back and leaves Z9401 active;
+    ' "ابطال همه" then cancels both.
+    <Fact>
+    Public Sub BansAreAllReactivatedAndAllCancelled()
+        J.Parties()
+        J.Screen(Of FrmProhibitGoodSaleHeader)("مدیریت ممنوع الفروش کالا",
+            Sub(H)
+                For Each G In {"Z9401", "Z9402"}
+                    Dialogs.Answering(Of FrmProhibitGoodSaleEntry)(Sub() J.Click(H, "radMenuItem2"),
+                        Sub(D)
+                            CType(Members.Field(D, "cmbPGroup"), ComboBox).SelectedValue = 3
+                            J.Pick(J.Btn(D, "انتخاب مشمولین"), "1")
+                            J.Pick(J.Btn(D, "انتخاب کالا"), G)
+                            J.Btn(D, "ثبت").PerformClick()
+                        End Sub)
+                Next
+                CType(Members.Field(H, "startdate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                CType(Members.Field(H, "enddate"), JALNETIXCalendar).TextDate = Pub1.curDate
+                J.Click(H, "radMenuItem1")
+                Dim P = CType(Members.Field(H, "gridProd"), Janus.Windows.GridEX.GridEX)
+                P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) Convert.ToString(P.GetRow(I).Cells("GoodCode").Value) = "Z9402")
+                Dialogs.Answering(Sub() J.Click(H, "radMenuItem4"))
+                Assert.Equal({"Z9401 1", "Z9402 2"}, J.Rows("Select GoodCode, StatusID From S_ProhibitGoodSale Where GoodCode Like N'Z94%' Order By GoodCode"))
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(H, "enuEbtaleHameRet")).Skip(1))
+                Assert.Equal({"Z9401 1", "Z9402 1"}, J.Rows("Select GoodCode, StatusID From S_ProhibitGoodSale Where GoodCode Like N'Z94%' Order By GoodCode"))
+                Assert.Empty(Dialogs.Answering(Sub() J.Click(H, "enuEbtaleHame")).Skip(1))
+            End Sub)
+        Assert.Equal({"Z9401 2", "Z9402 2"}, J.Rows("Select GoodCode, StatusID From S_ProhibitGoodSale Where GoodCode Like N'Z94%' Order By GoodCode"))
+    End Sub
 End Class

@@ -179,14 +179,15 @@ WHERE        (gg.CatCode = 11) and (p.PGroupID=6) and
             }
 
             // Walks every grid row. It skips group headers and other non-record rows, as well as
-            // rows with no first-cell value or an empty GoodCode.
+            // rows with no first-cell value, an empty GoodCode or a ban not active (StatusID 1):
+            // the procedure turns a cancelled ban active again.
             for (int i = 0; i <= gridProd.RowCount - 1; i++) // look for each row contineously 
             {
                 if (gridProd.GetRow(i).RowType == RowType.Record)
                 {
                     if (gridProd.GetRow(i).Cells[0].Value != null)
                     {
-                        if (gridProd.GetRow(i).Cells["GoodCode"].Value.ToString() != "")
+                        if (gridProd.GetRow(i).Cells["GoodCode"].Value.ToString() != "" && gridProd.GetRow(i).Cells["StatusID"].Value.ToString() == "1")
                         {
 
 
@@ -264,7 +265,7 @@ WHERE        (gg.CatCode = 11) and (p.PGroupID=6) and
                 {
                     if (gridProd.GetRow(i).Cells[0].Value != null)
                     {
-                        if (gridProd.GetRow(i).Cells["GoodCode"].Value.ToString() != "")
+                        if (gridProd.GetRow(i).Cells["GoodCode"].Value.ToString() != "" && gridProd.GetRow(i).Cells["StatusID"].Value.ToString() == "2")
                         {
 
 
