@@ -142,7 +142,8 @@ Public Class ZenriRiaJobs2Tests
     End Sub
 
     ' A quota (سهمیه بندی کالا, new): saved without goods it is refused; its goods are not picked before its kind; with its centre taken off the list again
-    ' it is refused for no one; 5 of Z9401 per invoice line at centre 1 (picked again) is saved active with its good and centre.
+    ' it is refused for no one; 5 of Z9401 per invoice line at centre 1 (picked again) is saved active with its good and centre, and listed by a search
+    ' whose range holds its whole period.
     <Fact>
     Public Sub QuotaIsSavedWithItsGoodAndCentre()
         J.Parties()
@@ -168,6 +169,12 @@ Public Class ZenriRiaJobs2Tests
                         J.Pick(CType(Members.Field(D, "uiButton5"), Button), "1")
                         Assert.Equal({"آیا برای ثبت نهایی مطمئن هستید؟"}, Yes(Sub() J.Click(D, "btnOk")))
                     End Sub)
+                ' Listed by a search from 1400 to 1500, which its whole period lies inside.
+                CType(Members.Field(H, "startdate"), JALNETIXCalendar).TextDate = "1400/01/01"
+                CType(Members.Field(H, "enddate"), JALNETIXCalendar).TextDate = "1500/01/01"
+                J.Click(H, "radMenuItem1")
+                Dim G = CType(Members.Field(H, "gridProd"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({Pub1.curDate & " 1499/12/29 5.00"}, ZenriRiaJobs3Tests.Lines(G, "StartDate", "EndDate", "LimitAmount"))
             End Sub)
         Assert.Equal({"5.00 1 1 Z9401 1 3"}, J.Rows("Select l.LimitAmount, l.LimitType, l.LimitStatus, g.GoodCode, d.PCode, d.PGroupID From S_SalesLimitation l Join S_SaleLimitationGoodCode g On g.LimitID = l.LimitID" &
                                                   " Join S_SalesLimitationDetails d On d.LimitID = l.LimitID Where g.GoodCode Like N'Z94%'"))
