@@ -61,11 +61,12 @@ Public Class ZenriRiaJobs2Tests
 
     ' A promotion (ليست جوايز و تخفيفات, new) of supplier 9431: 2 or more of Z9401 on a line earn one Z9402 to be chosen; approved, its condition is found
     ' on the "مرور جوایز و تخفیفات" page by its search with no kind ticked, and an order of 3 x Z9401 offers it in the prize-choice dialog and the
-    ' order keeps the prize ticked there. A condition without its amount is refused first.
+    ' order keeps the prize ticked there; on its prize test a basket line deleted keeps the prize the other lines still earn. A condition without its
+    ' amount is refused first.
     <Fact>
     Public Sub PromotionGivesTheChosenPrizeOnAnOrder()
         Parties()
-        Dim Offered As String() = Nothing, Kept As String() = Nothing
+        Dim Offered As String() = Nothing, Kept As String() = Nothing, Shown As String() = Nothing
         Try
             J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
                 Sub(H)
@@ -134,11 +135,38 @@ Public Class ZenriRiaJobs2Tests
                         End Sub)
                 End Sub)
             Kept = J.Rows("Select s.GoodCode, s.ProQty From S_SalesPromotion s Join GRDBHeader h On h.idGRDB = s.OrderID Where h.DetailCode1 = 9401")
+            ' The prize test ("تست جوایز"): 1 x Z9402, then 3 x Z9401 with its prize chosen; Z9402 deleted from the basket keeps the prize 3 x Z9401 still earns.
+            J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
+                Sub(H)
+                    Dialogs.Answering(Of FrmPromotionTest)(Sub() J.Click(H, "radMenuItem5"),
+                        Sub(T)
+                            Dim P = CType(Members.Field(T, "gridProd"), Janus.Windows.GridEX.GridEX)
+                            For Each Q In {({"Z9402", "1"}), ({"Z9401", "3"})}
+                                P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) Convert.ToString(P.GetRow(I).Cells("GoodCode").Value) = Q(0))
+                                Dialogs.Answering(Of Form)(Sub() Members.Invoke(P, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, P.Row)),
+                                    Sub(D)
+                                        If TypeOf D Is FrmOrderProdEntry Then
+                                            CType(Members.Field(D, "txtQty1"), TextBox).Text = Q(1)
+                                            J.Click(D, "btnOk")
+                                        ElseIf TypeOf D Is FrmPrizeSelect Then
+                                            D.Controls.OfType(Of DataGridView).Single.Rows(0).Cells("Selected").Value = True
+                                            J.Btn(D, "تایید").PerformClick()
+                                        End If
+                                    End Sub)
+                            Next
+                            Dim B = CType(Members.Field(T, "gridBasket"), Janus.Windows.GridEX.GridEX)
+                            B.Row = Enumerable.Range(0, B.RowCount).Single(Function(I) Convert.ToString(B.GetRow(I).Cells("GoodCode").Value) = "Z9402")
+                            Dialogs.Answering(Sub() Members.Invoke(B, "OnCellContentClick", New DataGridViewCellEventArgs(B.Columns("Delete").Index, B.Row)))
+                            Shown = ZenriRiaJobs3Tests.Lines(CType(Members.Field(T, "gridEX1"), Janus.Windows.GridEX.GridEX), "GoodCode", "ProQty")
+                            T.Close()
+                        End Sub)
+                End Sub)
         Finally
             NoPromotion()
         End Try
         Assert.Equal({"Z9402 1"}, Offered)
         Assert.Equal({"Z9402 1"}, Kept)
+        Assert.Equal({"Z9402 1"}, Shown)
     End Sub
 
     ' A quota (سهمیه بندی کالا, new): saved without goods it is refused; its goods are not picked before its kind; with its centre taken off the list again

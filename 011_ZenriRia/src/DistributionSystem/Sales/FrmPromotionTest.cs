@@ -253,11 +253,8 @@ namespace ZenriRia.DistributionSystem.Sales
                     }
                 }
 
-                // dtprize is emptied here, after the basket rebuild, so the procedure sees an
-                // empty prize list. The join below then runs against that empty table, which makes
-                // dd empty after every delete.
-                dtprize.Rows.Clear();
-
+                // dtprize still holds the prizes on display (refilled from gridEX1 after each add
+                // or delete), so the join below keeps those the smaller basket still earns.
                 SqlParameter[] parameters = new SqlParameter[7];
                 for (int l = 0; l < parameters.Length; l++)
                 {
