@@ -139,6 +139,32 @@ Public Class MaliJobsTests
             End Try
         End Sub)
     End Sub
+    ' A voucher begun on the next number, which another user's voucher takes before "ثبت", is saved on the number after it; the other voucher is kept.
+    <Fact>
+    Public Sub VoucherWhoseNumberIsTakenMeanwhileIsSavedOnTheNext()
+        FromRibbon("صدور سند", Sub(F)
+            Dim D = CType(F, Mali.frmAccDocuments)
+            Dim No = CInt(TestDb.Scalar("Select IsNull(Max(TempDocNo), 0) + 1 From A_AccDocuments Where FinancYear = N'1405'"))
+            Try
+                D.TempDocNo.Text = CStr(No)
+                Assert.Empty(Dialogs.Answering(Sub() Key(D.TempDocNo, Keys.Return)))
+                D.SemiDocDate.Text = "1405/11/26" : Members.Invoke(D.SemiDocDate, "OnLeave", EventArgs.Empty)
+                D.DocDesc.Text = "شماره گرفته شده"
+                Assert.Empty(Dialogs.Answering(Sub()
+                                                   Typed(D.fgList, 1, 2, "11101") : Typed(D.fgList, 1, 1, "1001") : Typed(D.fgList, 1, 3, "واريز") : Typed(D.fgList, 1, 4, "900")
+                                                   Typed(D.fgList, 2, 2, "61101") : Typed(D.fgList, 2, 1, "1001") : Typed(D.fgList, 2, 5, "900")
+                                               End Sub))
+                SQLLib.ExecuteX("Insert Into A_AccDocuments (FinancYear, TempDocNo, DocDesc, DocDate, strDocDate, UserCode) Values (N'1405', " & No & ", N'ديگري', " & DateConvert.DtoN("1405/11/26") & ", N'1405/11/26', 1)")
+                Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+                Assert.Equal(No + 1, CInt(D.TempDocNo.Text))
+                Assert.Equal({"11101 1001 واريز 900 0", "61101 1001 واريز 0 900"}, Lines(No + 1))
+                Assert.Equal({"ديگري", "شماره گرفته شده"}, SQLLib.SelectX("Select DocDesc From A_AccDocuments Where FinancYear = N'1405' And TempDocNo In (" & No & ", " & No + 1 & ") Order By TempDocNo").Rows.Cast(Of DataRow).Select(Function(R) CStr(R(0))).ToArray())
+            Finally
+                SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No)
+                SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No + 1)
+            End Try
+        End Sub)
+    End Sub
     ' A wrong date (1405/13/40) is refused on leaving the box and again on "ثبت", which puts the focus back in the box; the main window, activated again
     ' as the message box closes (the window manager's WM_ACTIVATE, which Xvfb without one does not send), shows it no more; corrected, the voucher is saved.
     <Fact>

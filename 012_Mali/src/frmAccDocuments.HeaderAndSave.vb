@@ -259,7 +259,7 @@ Partial Friend Class frmAccDocuments
                 End If
                 dtAutoDoc = Nothing
 
-            ElseIf Err.Number = -2147217873 Then  'if this not the err is (biz)
+            ElseIf TypeOf Err.GetException() Is SqlException AndAlso CType(Err.GetException(), SqlException).Number = 2627 Then  'the number is taken: the primary key is violated
 
                 TempDocNo.Text = TempDocNo.Text + 1
 
