@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Search dialogs and callers exchange results through these shared fields. The helpers here read
-''' them after ShowDialog returns. Only fvpInvCode (in BaseSearch) and fvpCode (in srchDescPublic)
-''' are reset before a search.
+''' them after ShowDialog returns. Only fvpInvCode (in BaseSearch and NestedBaseSearch) and fvpCode
+''' (in srchDescPublic) are reset before a search.
 ''' </summary>
 Friend Module Dsc_Srch
 
@@ -90,6 +90,8 @@ Friend Module Dsc_Srch
                           Optional ByRef pMInvcode As String = "")
 
         Dim f_BaseSearchNested As New frmBaseSearchNested
+        ' Reset so an inventory code from an earlier search is not returned.
+        fvpInvCode = 0
         With f_BaseSearchNested
             .allowDifferentDet1 = pAllowDifferentDet1
             .allowDifferentDet2 = pAllowDifferentDet2
