@@ -62,6 +62,24 @@ Public Class InvAccJobsTests
         SQLLib.ExecuteX("Delete From A_AstAccIdent Where AstAccCode In (1351, 1352)")
     End Sub
 
+    ' The category accounts screen, left for another window and come back to, keeps the cell the user is on.
+    <Fact>
+    Public Sub CategoryAccountsKeepTheirRowWhenTheScreenIsComeBackTo()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        InvAccCostingTests.CategoryEntered(2, "كالاي ساخته شده")
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقه كالا", Sub(F)
+            Dim G = Box(Of C1.Win.C1FlexGrid.C1FlexGrid)(F, "dgList")
+            Dim R = G.Rows.Count - 1
+            Assert.True(R > G.Rows.Fixed)
+            G.Select(R, 3)
+            Dim Other As New frmDateConvertor With {.MdiParent = F.MdiParent}
+            Other.Show()
+            F.Activate()
+            Other.Close()
+            Assert.Equal({R, 3}, {G.Row, G.Col})
+        End Sub)
+    End Sub
+
     ' Space on a voucher kind turns its "makes a voucher" flag on in BaseDoc, and again off.
     <Fact>
     Public Sub VoucherKindFlagToggledInTheGridIsSaved()

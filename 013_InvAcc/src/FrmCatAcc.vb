@@ -63,6 +63,7 @@ Partial Friend Class frmCatAcc
 
             adcCatSource.DataSource = UseX("INA_vwGoodCat")
             dgList.Col = 2
+            FLoad = False
         End If
 
     End Sub
