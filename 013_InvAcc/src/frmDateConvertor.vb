@@ -127,7 +127,7 @@ Friend Class frmDateConvertor
 		End If
 	End Function
 	Function ENControl(ByRef Date_ As String) As Boolean
-		If Val(Mid(Date_, 1, 4)) < 2002 And Val(Mid(Date_, 6, 2)) < 8 And Val(Mid(Date_, 10)) < 25 Then
+		If Val(Mid(Date_, 1, 4)) * 10000 + Val(Mid(Date_, 6, 2)) * 100 + Val(Mid(Date_, 9)) < 20020825 Then
 			MsgBox("تاريخ بايد بزرگتر از 2002/08/25 باشد")
 			ENControl = False
 			Exit Function
