@@ -88,6 +88,36 @@ Public Class FreshDbJobsTests
         Assert.Equal({"9954 اداري"}, SalaryJobsTests.Lines("Select O.CostCode, V.CostDesc From P_SalaryOrderLast O Join P_vwCostCenter V On V.CostCode = O.CostCode Where O.Pcode = 9956"))
     End Sub
 
+    ' With a currency defined, detail accounts saved with the currency box unticked keep no currency (ACode 0): one added on the
+    ' detail account screen, and one entered elsewhere (no ACode) edited there.
+    <Fact>
+    Public Sub DetailAccountSavedWithTheCurrencyUntickedKeepsNoCurrency()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Insert Into A_Arz (ACode, AName, APrice) Values (840, N'دلار', 480000)") ' as 002's currencies screen enters it
+               End Sub)
+        NewClass(9321, "تامين كنندگان", 7, 9321001, "تامين كننده يك")
+        SQLLib.ExecuteX("Insert Into A_DetailAccIdent (DetailAccCode, DetailAccDesc, DetailClass) Values (9321002, N'تامين كننده دو', 9321)") ' as 011's customers screen enters one
+        MainTests.FromRibbon("حسابداري انبار", "معرفي طبقات تفصیل", Sub(F)
+            Dim L = CType(F, frmDetailClassIdent)
+            L.AdcDGSource.Position = L.AdcDGSource.Find("ClassCode", 9321)
+            Assert.Empty(Dialogs.Answering(Of Form)(Sub() L.cmdDetail.PerformClick(),
+                Sub(D)
+                    If TypeOf D Is frmDetailAccIdent Then
+                        Dim A = CType(D, frmDetailAccIdent)
+                        A.BeginInvoke(Sub()
+                                          A.adcdetSource.Position = A.adcdetSource.Find("DetailAccCode", 9321002)
+                                          A.cmdMod.PerformClick()
+                                          A.cmdExit.PerformClick()
+                                      End Sub)
+                    ElseIf TypeOf D Is frmDetailAcc Then
+                        CType(D, frmDetailAcc).cmdOk.PerformClick()
+                    End If
+                End Sub))
+        End Sub)
+        Assert.Equal(2, CInt(TestDb.Scalar("Select Count(*) From A_DetailAccIdent Where DetailAccCode In (9321001, 9321002) And ACode = 0")))
+    End Sub
+
     ' A good recalled on "معرفي كالا" by its code: its name is shown, with no message.
     <Fact>
     Public Sub GoodIsRecalledByItsCode()

@@ -366,8 +366,8 @@ Public Class frmDetailAcc
 			Else
 				Str1 = Str1 & ",Null"
 			End If
-            ' When no currency text is shown, ACode is written as 0.
-            Str1 = Str1 & " , " + If(dcbArz.Text = "", "0", dcbArz.SelectedValue.ToString()) & ")"
+            ' When the currency box is unticked or no currency text is shown, ACode is written as 0.
+            Str1 = Str1 & " , " + If(Check1.CheckState <> CheckState.Checked Or dcbArz.Text = "", "0", dcbArz.SelectedValue.ToString()) & ")"
 
         Else
             Str1 = "update A_DetailAccident set "
@@ -375,7 +375,7 @@ Public Class frmDetailAcc
 			Str1 = Str1 & "DetailAccDesc  =  '" + Replace(Trim(DetailAccDesc.Text), "'", "''")
 			Str1 = Str1 & "' ,DetailClass = " & DetClassValue
 			Str1 = Str1 & " , groupid = " & IntGroupid
-			Str1 = Str1 & " , ACode = " & IIf(dcbArz.Text = "", "0", dcbArz.SelectedValue)
+			Str1 = Str1 & " , ACode = " & IIf(Check1.CheckState <> CheckState.Checked Or dcbArz.Text = "", "0", dcbArz.SelectedValue)
 			Str1 = Str1 & " where  DetailAccCode = " & DetCodeValue
 		End If
 		
