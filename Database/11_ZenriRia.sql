@@ -487,8 +487,8 @@ CREATE TABLE S_PromotionPrizeDetails (
     PrizeDefault int NULL
 )
 GO
--- Prize details of the promotions active on @Date, beside each good of their condition's basket and the quantity the condition asks for.
-CREATE FUNCTION dbo.S_Fn_ActivePrizes (@Date nvarchar(10))
+-- Prize details of the promotions of status @Status (1 active) on @Date, beside each good of their condition's basket and the quantity the condition asks for.
+CREATE FUNCTION dbo.S_Fn_ActivePrizes (@Date nvarchar(10), @Status int)
 RETURNS TABLE
 AS
 RETURN (
@@ -498,7 +498,7 @@ RETURN (
     JOIN S_PromotionConditionBasket b ON b.ConditionID = c.ConditionID
     JOIN S_PromotionPrizeHeader ph ON ph.ConditionID = c.ConditionID AND ISNULL(ph.LevelID, 0) = ISNULL(c.LevelID, 0)
     JOIN S_PromotionPrizeDetails d ON d.PrizeID = ph.PrizeID
-    WHERE @Date BETWEEN h.StartDate AND h.EndDate AND h.PromotionStatus = 1 AND ISNULL(c.ConStatus, 0) = 0
+    WHERE @Date BETWEEN h.StartDate AND h.EndDate AND h.PromotionStatus = @Status AND ISNULL(c.ConStatus, 0) = 0
 )
 GO
 -- The prizes an order earns on @Date: per prize detail whose condition's basket goods the order holds at least CondAmount of.
@@ -509,7 +509,7 @@ RETURN (
     SELECT p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName,
            CASE WHEN ISNULL(p.PrizeQtyType, 0) = 0 THEN ISNULL(p.PrizeQty, 0) ELSE SUM(b.Amount) * ISNULL(p.PrizeQty, 0) / 100 END AS ProQty,
            ISNULL(p.PrizeAmount, 0) + SUM(b.Amount * b.Fee) * ISNULL(p.PrizePercent, 0) / 100 AS ProAmount, ISNULL(p.PrizePaymentDay, 0) AS ProPayment
-    FROM dbo.S_Fn_ActivePrizes(@Date) p
+    FROM dbo.S_Fn_ActivePrizes(@Date, 1) p
     JOIN GoodRDBase b ON b.GoodCode = p.BasketGood
     JOIN GRDBHeader h ON h.TypeNo = b.TypeNo AND h.FinancYear = b.FinancYear AND h.RDBaseNo = b.RDBaseNo AND h.idGRDB = @idGRDB
     LEFT JOIN Good g ON g.GoodCode = p.GoodCode
@@ -517,17 +517,20 @@ RETURN (
     HAVING SUM(b.Amount) >= p.CondAmount
 )
 GO
--- FrmOrderEntry: the prizes a basket (@tblorder) earns on @orderdate, as S_Fn_OrderPrizes does for a saved order.
-CREATE PROCEDURE dbo.S_Get_SalesPromotion @tblorder dbo.OrderTable READONLY, @orderdate nvarchar(10), @dtPrize dbo.PrizeDetailID READONLY, @InvCode int, @CustomerID int
+-- FrmOrderEntry: the prizes a basket (@tblorder) earns on @orderdate, as S_Fn_OrderPrizes does for a saved order;
+-- FrmPromotionTest also sends the status of the promotions to try (1 active, 0 new) and the one promotion to try, if any.
+CREATE PROCEDURE dbo.S_Get_SalesPromotion @tblorder dbo.OrderTable READONLY, @orderdate nvarchar(10), @dtPrize dbo.PrizeDetailID READONLY, @InvCode int, @CustomerID int,
+    @PromotionStatus int = 1, @PromotionTestID int = NULL
 AS
 BEGIN
     SELECT p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName,
            CASE WHEN ISNULL(p.PrizeQtyType, 0) = 0 THEN ISNULL(p.PrizeQty, 0) ELSE SUM(o.ProdQty) * ISNULL(p.PrizeQty, 0) / 100 END AS ProQty,
            ISNULL(p.PrizeAmount, 0) + SUM(o.ProdQty * o.ProdPrice) * ISNULL(p.PrizePercent, 0) / 100 AS ProAmount, ISNULL(p.PrizePaymentDay, 0) AS ProPayment
-    FROM dbo.S_Fn_ActivePrizes(@orderdate) p
+    FROM dbo.S_Fn_ActivePrizes(@orderdate, @PromotionStatus) p
     JOIN @tblorder o ON o.ProductID = p.BasketGood
     LEFT JOIN Good g ON g.GoodCode = p.GoodCode
     WHERE ISNULL((SELECT TOP 1 x.OpStatus FROM S_CustomerDenyToPromotion x WHERE x.CustomerID = @CustomerID ORDER BY x.RegID DESC), 0) <> 1
+      AND (@PromotionTestID IS NULL OR p.PromotionID = @PromotionTestID)
     GROUP BY p.PromotionID, p.ConditionID, p.LevelID, p.PrizeType, p.PrizeID, p.PrizeDetailID, p.GoodCode, g.GoodName, p.PrizeQty, p.PrizeQtyType, p.PrizeAmount, p.PrizePercent, p.PrizePaymentDay, p.CondAmount
     HAVING SUM(o.ProdQty) >= p.CondAmount
 END

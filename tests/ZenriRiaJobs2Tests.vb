@@ -135,6 +135,25 @@ Public Class ZenriRiaJobs2Tests
                         End Sub)
                 End Sub)
             Kept = J.Rows("Select s.GoodCode, s.ProQty From S_SalesPromotion s Join GRDBHeader h On h.idGRDB = s.OrderID Where h.DetailCode1 = 9401")
+            ' The prize test on the new (not yet approved) promotions offers no prize of the approved one for 3 x Z9401.
+            Dim Trial As New List(Of String)
+            J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
+                Sub(H)
+                    Dialogs.Answering(Of FrmPromotionTest)(Sub() J.Click(H, "radMenuItem5"),
+                        Sub(T)
+                            CType(Members.Field(T, "radioButton2"), RadioButton).Checked = True
+                            Dim P = CType(Members.Field(T, "gridProd"), Janus.Windows.GridEX.GridEX)
+                            P.Row = Enumerable.Range(0, P.RowCount).Single(Function(I) Convert.ToString(P.GetRow(I).Cells("GoodCode").Value) = "Z9401")
+                            Dialogs.Answering(Of Form)(Sub() Members.Invoke(P, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, P.Row)),
+                                Sub(D)
+                                    If TypeOf D Is FrmOrderProdEntry OrElse TypeOf D Is FrmPrizeSelect Then Trial.Add(D.GetType.Name)
+                                    If TypeOf D Is FrmOrderProdEntry Then CType(Members.Field(D, "txtQty1"), TextBox).Text = "3" : J.Click(D, "btnOk")
+                                    If TypeOf D Is FrmPrizeSelect Then D.Close()
+                                End Sub)
+                            T.Close()
+                        End Sub)
+                End Sub)
+            Assert.Equal({"FrmOrderProdEntry"}, Trial)
             ' The prize test ("تست جوایز"): 1 x Z9402, then 3 x Z9401 with its prize chosen; Z9402 deleted from the basket keeps the prize 3 x Z9401 still earns.
             J.Screen(Of FrmPromotionHeader)("ليست جوايز و تخفيفات",
                 Sub(H)
