@@ -9,7 +9,7 @@ Public Class InvAccTests
     End Sub
 
     <Fact>
-    Public Sub DateConvertorTurnsPersianToGregorianAndBackAndRefusesDay31OfAutumn()
+    Public Sub DateConvertorTurnsPersianToGregorianAndBackAndRefusesDay31OfAutumnAndGregorianDatesBefore2002()
         Ui.Run(Sub()
             Using F As New frmDateConvertor
                 F.Show()
@@ -21,18 +21,7 @@ Public Class InvAccTests
                 F.maskDate.Text = "1405/07/31"
                 Assert.Contains("روز نادرست است", Dialogs.Answering(Sub() F._optLan_1.Checked = True))
                 Assert.Equal("1405/07/31", F.maskDate.Text)
-            End Using
-        End Sub)
-    End Sub
-
-    ' A Gregorian date before 2002/08/25 in a later month and day (2001/12/30) is refused by the converter's lower bound.
-    <Fact>
-    Public Sub DateConvertorRefusesAGregorianDateBeforeItsBound()
-        Ui.Run(Sub()
-            Using F As New frmDateConvertor
-                F.Show()
-                F.maskDate.Text = "1405/01/01"
-                F._optLan_1.Checked = True
+                ' A Gregorian date before 2002/08/25 in a later month and day is refused by the lower bound.
                 F.maskDate.Text = "2001/12/30"
                 Assert.Contains("تاريخ بايد بزرگتر از 2002/08/25 باشد", Dialogs.Answering(Sub() F._optLan_0.Checked = True))
                 Assert.Equal("2001/12/30", F.maskDate.Text)
