@@ -139,6 +139,27 @@ Public Class MaliJobsTests
             End Try
         End Sub)
     End Sub
+    ' A saved voucher of two lines, opened by its number and copied as new from the toolbar ("SaveAs"), is saved on the next number with the same lines.
+    <Fact>
+    Public Sub VoucherCopiedAsNewIsSavedOnTheNextNumber()
+        Dim No = Voucher("1405/11/27", "رونوشت", {"11101", "1001", "واريز", "800", "", "61101", "1001", "واريز", "", "800"})
+        Dim Copy = 0
+        Try
+            FromRibbon("صدور سند", Sub(F)
+                Dim D = CType(F, Mali.frmAccDocuments)
+                D.TempDocNo.Text = CStr(No)
+                Assert.Empty(Yes(Sub() Key(D.TempDocNo, Keys.Return)))
+                Assert.Empty(Yes(Sub() D.Toolbar1.Items("SaveAs").PerformClick()))
+                Copy = CInt(D.TempDocNo.Text)
+                Assert.Equal(No + 1, Copy)
+                Assert.Equal({".ثبت انجام شد"}, Yes(Sub() D.cmdSave.PerformClick()))
+                Assert.Equal({"11101 1001 واريز 800 0", "61101 1001 واريز 0 800"}, Lines(Copy))
+                Assert.Equal("رونوشت", CStr(TestDb.Scalar("Select DocDesc From A_AccDocuments Where FinancYear = N'1405' And TempDocNo = " & Copy)))
+            End Sub)
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Exec A_spDeleteDoc N'1405', " & No & " Exec A_spDeleteDoc N'1405', " & No + 1))
+        End Try
+    End Sub
     ' A voucher begun on the next number, which another user's voucher takes before "ثبت", is saved on the number after it; the other voucher is kept.
     <Fact>
     Public Sub VoucherWhoseNumberIsTakenMeanwhileIsSavedOnTheNext()

@@ -165,7 +165,7 @@ Partial Friend Class frmAccDocuments
         DocModFlag = True
 
 
-        Call SetState(JMPUB.Pub1.enmFormState.Edit)
+        Call SetState(JMPUB.Pub1.enmFormState.Add)
 
         SemiDocDate.Focus()
 
