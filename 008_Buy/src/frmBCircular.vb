@@ -228,7 +228,7 @@ Class frmBCircular
                         Cmd = "DELETE From BGoodCredit Where AId=@AId And GoodCode =@GoodCode"
 
                 End Select
-                ExecuteParams(Cmd, sTrans, "@AId", fgList.TextMatrix(i, ClAId), "@GoodCode", fgList.TextMatrix(i, ClGoodCode))
+                If ExecuteParams(Cmd, sTrans, "@AId", fgList.TextMatrix(i, ClAId), "@GoodCode", fgList.TextMatrix(i, ClGoodCode)) < 0 Then GoTo RollBackLabel
             ElseIf fgList.TextMatrix(i, ClFlag) = "EDIT" And fgList.TextMatrix(i, ClAId) <> "" Then  'ويرايش انجام گردد
                 Select Case CallType_
                     Case enmCircular.GoodAward
@@ -241,7 +241,7 @@ Class frmBCircular
                         Cmd = "UPDATE BGoodCredit SET  gcount=@gcount ,gaward=@gaward WHERE AId=@AId And GoodCode =@GoodCode"
 
                 End Select
-                ExecuteParams(Cmd, sTrans, "@gcount", fgList.TextMatrix(i, Clgcount), "@gaward", fgList.TextMatrix(i, Clgaward), "@AId", fgList.TextMatrix(i, ClAId), "@GoodCode", fgList.TextMatrix(i, ClGoodCode))
+                If ExecuteParams(Cmd, sTrans, "@gcount", fgList.TextMatrix(i, Clgcount), "@gaward", fgList.TextMatrix(i, Clgaward), "@AId", fgList.TextMatrix(i, ClAId), "@GoodCode", fgList.TextMatrix(i, ClGoodCode)) < 0 Then GoTo RollBackLabel
             ElseIf fgList.TextMatrix(i, ClFlag) = "EDIT" Or fgList.TextMatrix(i, ClFlag) = "ADD" Then  'Insert  انجام گردد
                 Select Case CallType_
                     Case enmCircular.GoodAward
@@ -252,7 +252,7 @@ Class frmBCircular
                         Cmd = "INSERT BGoodCredit( GoodCode,gcount,gaward,AId) Values(@GoodCode, @gcount ,@gaward ,@AId)"
 
                 End Select
-                ExecuteParams(Cmd, sTrans, "@GoodCode", fgList.TextMatrix(i, ClGoodCode), "@gcount", fgList.TextMatrix(i, Clgcount), "@gaward", fgList.TextMatrix(i, Clgaward), "@AId", mAId)
+                If ExecuteParams(Cmd, sTrans, "@GoodCode", fgList.TextMatrix(i, ClGoodCode), "@gcount", fgList.TextMatrix(i, Clgcount), "@gaward", fgList.TextMatrix(i, Clgaward), "@AId", mAId) < 0 Then GoTo RollBackLabel
             Else
             End If
 Cont:

@@ -409,7 +409,7 @@ Friend Class frmBCircularWithCredit
             Cmd = "DELETE From BGoodCredit Where AId=@p0 And GoodCode =@p1"
         End Select
 
-        ExecuteWithParams(Cmd, trnew, fgList.TextMatrix(counter, ClAId), fgList.TextMatrix(counter, ClGoodCode))
+        If ExecuteWithParams(Cmd, trnew, fgList.TextMatrix(counter, ClAId), fgList.TextMatrix(counter, ClGoodCode)) < 0 Then GoTo rollbackerr
       ElseIf fgList.TextMatrix(counter, ClFlag) = "EDIT" And fgList.TextMatrix(counter, ClAId) <> "" Then
 
         Select Case CallType_
@@ -434,7 +434,7 @@ Friend Class frmBCircularWithCredit
         End Select
 
         ' The argument order follows @p0..@p3: gcount, gaward, AId, GoodCode.
-        ExecuteWithParams(Cmd, trnew, fgList.TextMatrix(counter, Clgcount), fgList.TextMatrix(counter, Clgaward), fgList.TextMatrix(counter, ClAId), fgList.TextMatrix(counter, ClGoodCode))
+        If ExecuteWithParams(Cmd, trnew, fgList.TextMatrix(counter, Clgcount), fgList.TextMatrix(counter, Clgaward), fgList.TextMatrix(counter, ClAId), fgList.TextMatrix(counter, ClGoodCode)) < 0 Then GoTo rollbackerr
       ElseIf fgList.TextMatrix(counter, ClFlag) = "EDIT" Or fgList.TextMatrix(counter, ClFlag) = "ADD" Then
 
         Select Case CallType_
@@ -453,7 +453,7 @@ Friend Class frmBCircularWithCredit
         End Select
 
         ' Pid is the header id just inserted or updated, so new items attach to that header.
-        ExecuteWithParams(Cmd, trnew, fgList.TextMatrix(counter, ClGoodCode), fgList.TextMatrix(counter, Clgcount), fgList.TextMatrix(counter, Clgaward), Pid)
+        If ExecuteWithParams(Cmd, trnew, fgList.TextMatrix(counter, ClGoodCode), fgList.TextMatrix(counter, Clgcount), fgList.TextMatrix(counter, Clgaward), Pid) < 0 Then GoTo rollbackerr
       Else
       End If
     Next
