@@ -208,7 +208,7 @@ CREATE TABLE GoodCredit (
 )
 GO
 CREATE TABLE BGoodCreditH (
-    AId int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    AId int NOT NULL PRIMARY KEY,
     FromDate int NOT NULL,
     ToDate int NOT NULL,
     InDate int NULL,
