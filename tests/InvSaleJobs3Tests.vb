@@ -143,7 +143,10 @@ Public Class InvSaleJobs3Tests
     ' (picked under "All files") is refused on the error list; scanning stops at the TWAIN source manager (twain_32.dll, a Windows DLL).
     <Fact>
     Public Sub ReceiptPictureLoadedFromAFileIsStoredAndScanningFindsNoSourceManager()
-        Dim Pic = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3-receipt.png"), Txt = IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3-receipt.txt")
+        ' The files stand in a folder of their own: the open dialog lists the folder it returns to in a second thread, and a cancel while it
+        ' still lists a large folder (the temp folder) can hang under Mono.
+        Dim Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "InvSaleJobs3")).FullName
+        Dim Pic = IO.Path.Combine(Dir, "receipt.png"), Txt = IO.Path.Combine(Dir, "receipt.txt")
         Using B As New Bitmap(40, 20)
             B.SetPixel(3, 4, Color.Red)
             B.Save(Pic, Imaging.ImageFormat.Png)
