@@ -76,9 +76,10 @@ Friend Class frmDocDeleteDev
         ' added when missing.
         If Not DT.Columns.Contains("ErrDesc") Then DT.Columns.Add("ErrDesc", GetType(String))
         If Not DT.Columns.Contains("DelFlag") Then DT.Columns.Add("DelFlag", GetType(Boolean))
-        ' Every row starts unflagged, so the later filter keeps only rows committed in this run.
+        ' Every row starts unflagged, so the later filter keeps only rows committed or failed in this run.
         For V = 0 To DT.Rows.Count - 1
             DT.Rows(V).Item("DelFlag") = False
+            DT.Rows(V).Item("ErrDesc") = DBNull.Value
         Next
 
         Me.BackgroundWorker1.RunWorkerAsync()
@@ -212,16 +213,17 @@ Err_:
         DT3 = DT2.Clone
         For j As Integer = 0 To DT2.Rows.Count - 1
             Dim r As DataRow = DT2.Rows(j)
-            ' DelFlag is tested both as a Boolean and as its text.
-            If (r.Item("DelFlag") = True) Or ((r.Item("DelFlag").ToString = "True")) Then
+            ' DelFlag is tested both as a Boolean and as its text. A failed row (ErrDesc set) stays
+            ' too, so the completion can report it.
+            If (r.Item("DelFlag") = True) Or ((r.Item("DelFlag").ToString = "True")) Or r.Item("ErrDesc").ToString <> "" Then
                 DT3.ImportRow(r)
             End If
 
         Next j
 
         DT3.AcceptChanges()
-        ' From here DT holds only rows deleted in this run, and that table is what the grid shows
-        ' afterwards.
+        ' From here DT holds only rows deleted or failed in this run, and that table is what the grid
+        ' shows afterwards.
         DT = DT3.Copy
 
     End Sub
