@@ -224,4 +224,22 @@ Public Class InvAccJobs5Tests
             Ui.Run(Sub() SQLLib.ExecuteX("Delete From I_UserTypeInvAllow Where InvCode = 75 Delete From Inventory Where InvCode = 75"))
         End Try
     End Sub
+    ' The goods groups tree (F2 on the good's group box) asks for the group again when its OK is pressed before any group is clicked.
+    <Fact>
+    Public Sub GroupsTreeAsksForTheGroupWhenNoneIsClicked()
+        MainTests.FromRibbon("حسابداري انبار", "معرفي كالا", Sub(F)
+            Dim Failed As Exception = Nothing
+            Dim Shown = Dialogs.Answering(Of frmGrpGoodTree)(Sub() Members.Invoke(CType(F, frmGood).GrpCode, "OnKeyDown", New KeyEventArgs(Keys.F2)),
+                Sub(T) T.BeginInvoke(Sub()
+                                         Try
+                                             T.Command1.PerformClick()
+                                         Catch Ex As Exception
+                                             Failed = Ex
+                                         End Try
+                                         T.Close()
+                                     End Sub))
+            If Failed IsNot Nothing Then Throw Failed
+            Assert.Equal({"گروه مورد نظرتان را مجددا انتخاب كنيد"}, Shown)
+        End Sub)
+    End Sub
 End Class

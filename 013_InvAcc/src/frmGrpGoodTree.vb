@@ -32,7 +32,7 @@ Public Class frmGrpGoodTree
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
         Dim R As DataTable
         ' The root "R0" is not a real group and cannot be picked.
-        If CurNode IsNot Nothing And CurNode.Name <> "R0" Then
+        If CurNode IsNot Nothing AndAlso CurNode.Name <> "R0" Then
             R = SQLLib.UseX("GoodGroup", "GId=" & Mid(CurNode.Name, 2))
             ' Only pCatType 1 passes the chosen group back, either to the open frmGood
             ' (WhichOpenForm 1) or to Dsc_Srch (WhichOpenForm 2).
