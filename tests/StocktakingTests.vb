@@ -100,7 +100,7 @@ Public Class StocktakingTests
                  End Sub)
     End Sub
 
-    ' The count start date is written to the month's tags of the warehouse.
+    ' The count start date is written to the month's tags of the warehouse; for a month without tags it is not done.
     <Fact>
     Public Sub CountStartDateIsSetForTheWarehouseAndMonth()
         Seed(True)
@@ -112,6 +112,8 @@ Public Class StocktakingTests
                      T.mseToDate.Text = "1405/12/20"
                      Assert.Contains("عمليات انجام شد ", Dialogs.Answering(Sub() T.okbutton.PerformClick()))
                      Assert.Equal({"1405/12/20 " & DateConvert.DtoN("1405/12/20"), "1405/12/20 " & DateConvert.DtoN("1405/12/20")}, Rows("Select strToDate, ToDate"))
+                     T.Month_Renamed.SelectedIndex = 10
+                     Assert.Equal({"عمليات انجام نشد "}, Dialogs.Answering(Sub() T.okbutton.PerformClick()))
                  End Sub)
     End Sub
 

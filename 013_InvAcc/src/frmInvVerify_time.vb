@@ -123,9 +123,8 @@ Friend Class frmInvVerify_time
                     & "' And Invcode  = " & DataCombo1.SelectedValue _
                     & " And  Month = " & (Month_Renamed.SelectedIndex + 1)
 
-        ' Only a negative return counts as failure. An update that matches no row still reports
-        ' success.
-        If JMPUB.SQLLib.ExecuteX(strSql) < 0 Then
+        ' An update that matches no row (no tags for this year, month and warehouse) fails too.
+        If JMPUB.SQLLib.ExecuteX(strSql) <= 0 Then
             MsgBox("عمليات انجام نشد ", , "خطا")
             Exit Sub
         End If
