@@ -94,6 +94,20 @@ Public Class GoodInOutTests
         Assert.Equal({S1 + 3, S2 + 3}, {Stock("1001"), Stock("1002")})
     End Sub
 
+    ' On a receipt type that shows the second unit, 24 typed as the quantity of a good of 12 to its second unit saves the second quantity 2.
+    <Fact>
+    Public Sub QuantityTypedGivesTheSecondQuantityByTheUnitsRatio()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        ' SQL: 014's types screen and معرفي كالا enter the same flag and ratio
+        SQLLib.ExecuteX("Update GoodRDType Set SecondUnitFlag = 1 Where RDType = 1 And RecDlvType = 101 Update Good Set SecondUnit = N'جعبه', UnitsRatio = 12 Where GoodCode = N'1002'")
+        Try
+            Dim No = Entered("رسيد انبار", "", "1002", "24")
+            Assert.Equal(2.0, CDbl(TestDb.Scalar("Select SecondAmount From GoodRecDlv Where RDType = 1 And FinancYear = N'1405' And InvCode = 1 And RDNo = " & No)))
+        Finally
+            SQLLib.ExecuteX("Update GoodRDType Set SecondUnitFlag = 0 Where RDType = 1 And RecDlvType = 101 Update Good Set SecondUnit = Null, UnitsRatio = 1 Where GoodCode = N'1002'")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub EditedReceiptRewritesItsLinesAndStockUnlessAnInvoiceWasIssuedOnIt()
         Ui.Run(AddressOf TestDb.LoggedIn)

@@ -64,8 +64,9 @@ Partial Public Class frmGoodInOut
                     rs = SelectX(str)
                     If rs.Rows.Count > 0 Then
                         .TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo) = rs.Rows(0)(0)
-                        ' Amount is quantity times price, e.g. 4 * 2.5 = 10.
-                        .TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount) = Val(.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo)) * Val(.TextMatrix(eventArgs.Row, DlvColIndex.Price))
+                        ' The second quantity is the quantity divided by the units ratio (column 17), e.g.
+                        ' 24 / 12 = 2, as the base lines load it; a ratio of zero leaves it.
+                        If Val(.TextMatrix(eventArgs.Row, DlvColIndex.Price)) > 0 Then .TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount) = Val(.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo)) / Val(.TextMatrix(eventArgs.Row, DlvColIndex.Price))
 
                     End If
 
@@ -78,6 +79,7 @@ Partial Public Class frmGoodInOut
                     Exit Sub
                 End If
             End If
+        ' Column 11 holds the second quantity and column 17 the units ratio, so the quantity is their product.
         ElseIf eventArgs.Col = DlvColIndex.InvoiceVAmount And Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount)) > 0 And Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.Price)) > 0 Then
             vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo) = Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount)) * Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.Price))
 
@@ -93,10 +95,11 @@ Partial Public Class frmGoodInOut
         End If
         If eventArgs.Col = DlvColIndex.invoiceNo Then
 
-            ' An amount already present is left alone. It is filled only while column 11 is
-            ' visible and the amount is empty.
-            If (Not vsfGoodList.ColHidden(11) And Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo)) > 0 And vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount) = "") Then
-                vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount) = Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo)) * Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.Price))
+            ' A second quantity already present is left alone. It is filled, as the quantity divided
+            ' by the units ratio, only while column 11 is visible, the ratio above zero and the
+            ' second quantity empty.
+            If (Not vsfGoodList.ColHidden(11) And Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo)) > 0 And Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.Price)) > 0 And vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount) = "") Then
+                vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.InvoiceVAmount) = Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.invoiceNo)) / Val(vsfGoodList.TextMatrix(eventArgs.Row, DlvColIndex.Price))
 
             End If
         End If
