@@ -773,7 +773,8 @@ Public Class SalaryJobsTests
         Assert.Equal({"1200000 30000000"}, Lines("Select DaySalary, BasePrc From P_BaseRate Where [Group] = 99"))
     End Sub
 
-    ' Separation: an employee is separated with a cause, date and month (a year left at 0 is refused first), then the separation is undone.
+    ' Separation: an employee is separated with a cause, date and month (a year left at 0 is refused first), his file then opens with Save off,
+    ' then the separation is undone.
     <Fact>
     Public Sub SeparationIsRecordedAndUndone()
         SQLLib.ExecuteX("Delete From P_Personel Where Pcode = 9956 Delete From P_Base Where BaseType = 3 And BaseCode = 9956")
@@ -797,6 +798,15 @@ Public Class SalaryJobsTests
         Assert.Equal({"سال صحيح را مشخص كنيد", "ايا اين پرسنل از خدمت منفصل شده است"}, Texts.ToArray)
         Assert.Equal({Cause & " 1405 6"}, Lines("Select idLeaveCause, LeaveYear, LeaveMonth From P_Personel Where Pcode = 9956"))
         Assert.Equal(CInt(TestDb.Scalar("Select dbo.DtoN(N'1405/06/31')")), CInt(TestDb.Scalar("Select LeaveDate From P_Personel Where Pcode = 9956")))
+        ' The separated employee's file still opens, with the message, but with Save off.
+        Dim Saving As Boolean = True
+        Texts = OnScreen("حقوق و دستمزد", "مشخصات پرسنل", Sub(F)
+                                                           Click(F, "m_new")
+                                                           Enter(F, "Pcode", "9956")
+                                                           Saving = CType(Box(F, "m_Save"), Button).Enabled
+                                                       End Sub)
+        Assert.Equal({"ابن پرسنل منفصل از خدمت شده است."}, Texts.ToArray)
+        Assert.False(Saving)
         OnScreen("حقوق و دستمزد", "انفصال از خدمت", Sub(F)
                                                      Enter(F, "Pcode", "9956")
                                                      Click(F, "m_Return")

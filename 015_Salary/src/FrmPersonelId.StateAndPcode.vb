@@ -466,6 +466,8 @@ Partial Friend Class FrmPersonelId
             ' second.
             If pid.Rows(0).Item("ISAdvance") = 0 Then IsAdvance(0).Checked = True Else IsAdvance(1).Checked = True
             Call SetState(3)
+            ' Save is turned off after SetState, which turns it on, for an employee who has left service.
+            If Not IsDBNull(pid.Rows(0).Item("idleaveCause")) Then m_Save.Enabled = False
             Fname.Focus()
             pcode_valid = True
 
