@@ -129,12 +129,15 @@ Friend Class frmGift
         ' The procedure runs inside this transaction, and it is committed only when Calc_Gift
         ' returns True.
         OwnTrans = MyCn.BeginTransaction
+        DoLevel = True
         If Calc_Gift(ErrLevel + 1, OwnTrans) Then
             OwnTrans.Commit()
+            DoLevel = False
             JMPUB.Message.Msg(" محاسبات عيدي با موفقيت انجام شد", MsgBoxStyle.Information)
         Else
             JMPUB.Message.Msg("محاسبات انجام نشد")
             OwnTrans.Rollback()
+            DoLevel = False
             GoTo SqlError
         End If
         ' Disabling save stops a second run while the form stays open.
