@@ -8,7 +8,8 @@ Public Class AssetImportDataTests
     ' the screen's "nothing found". Both then selected, their goods added as asset names (94010001, next in the asset category, is held by a good of
     ' another category typed on 013's "معرفي كالا", so the name takes 94010002), the panel filled (class, purchase kind, place, custodian, receiver,
     ' price, scrap value, a cost centre: a detail account of class type 4 entered on 013) and applied, the first one's plate typed as 12 (the second keeps 2, a part of it), and saved:
-' two assets in use with their delivery, their plates and the values typed.
+' two assets in use with their delivery, their plates and the values typed. New plates
+' made for both then follow the cost centre's highest stored plate, one each.
     <Fact>
     Public Sub DeliveriesAreListedAsAssetsToTakeIn()
         Dim Goods As New AssetJobs4Tests, Lists As New AssetJobsTests
@@ -57,6 +58,9 @@ Public Class AssetImportDataTests
             AssetJobsTests.Press(F, "اعمال")
             Dim Said = AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "ذخیره اطلاعات دارایی ها"))
             Assert.Equal({"اطلاعات وارد شده صحیح است!", "کلیه اطلاعات منتقل شد"}, {Said.First, Said.Last})
+            AssetJobsTests.Press(F, "انتخاب همه")
+            Assert.Single(AssetJobsTests.Shown(Sub() AssetJobsTests.Press(F, "ساخت شماره پلاک جدید")))
+            Assert.Equal({"13", "14"}, Enumerable.Range(0, G.RowCount).Select(Function(R) Convert.ToString(G.GetRowCellValue(R, "bh"))).ToArray)
         End Sub)
         Dim Day = TestDb.Scalar("Select RDDate From GoodRecDlvH Where RDType = 2 And RDNo = " & D(0)).ToString
         Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي اداره مركزي در حال استفاده طبقه دوم آقاي امين " & Day & " 15000000 15000000 1001 " & N & " 1405 1000000").ToArray,

@@ -105,6 +105,7 @@ Partial Public Class frmImportData
         Dim sybm As String
         Dim newbh As String
         Dim msgstr As String
+        Dim givenbh As New List(Of String)
         For CNT = 0 To Me.EqGrid.SelectedRowsCount - 1
 
             ' GetSelectedRows returns row handles, which the get and set calls below expect.
@@ -124,6 +125,11 @@ Partial Public Class frmImportData
             End If
 
             newbh = Create_Bh(sybm)
+            ' Plates given to earlier rows of this pass are not stored yet, so Create_Bh returns them again.
+            While givenbh.Contains(newbh)
+                newbh = CStr(CLng(newbh) + 1)
+            End While
+            givenbh.Add(newbh)
 
             Me.EqGrid.SetRowCellValue(Index, Me.EqGrid.Columns("bh"), newbh)
         Next
