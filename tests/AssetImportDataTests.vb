@@ -8,7 +8,7 @@ Public Class AssetImportDataTests
     ' the screen's "nothing found". Both then selected, their goods added as asset names (94010001, next in the asset category, is held by a good of
     ' another category typed on 013's "معرفي كالا", so the name takes 94010002), the panel filled (class, purchase kind, place, custodian, receiver,
     ' price, scrap value, a cost centre: a detail account of class type 4 entered on 013) and applied, the first one's plate typed as 12 (the second keeps 2, a part of it), and saved:
-' two assets in use with their delivery, their plates and the values typed. New plates
+' two assets in use with their delivery, their plates and the values typed (a price above single precision's whole numbers kept to the rial). New plates
 ' made for both then follow the cost centre's highest stored plate, one each.
     <Fact>
     Public Sub DeliveriesAreListedAsAssetsToTakeIn()
@@ -46,7 +46,7 @@ Public Class AssetImportDataTests
             For Each B In {"cmbZclb رايانه ها", "cmbZjfs نقدي", "cmbSybm اداره مركزي", "cmbCfdd طبقه دوم", "cmbBgry آقاي امين"}
                 AssetJobsTests.Box(Of DevExpress.XtraEditors.LookUpEdit)(F, B.Split(" "c)(0)).EditValue = B.Substring(B.IndexOf(" ") + 1)
             Next
-            For Each B In {"TxtPerson 1001", "txtdj 15000000", "txtValdispose 1000000"}
+            For Each B In {"TxtPerson 1001", "txtdj 18750125", "txtValdispose 1000000"}
                 AssetJobsTests.Box(Of Control)(F, B.Split(" "c)(0)).Text = B.Split(" "c)(1)
             Next
             Members.Invoke(F, "TXTPerson_Leave", Nothing, EventArgs.Empty)
@@ -63,7 +63,7 @@ Public Class AssetImportDataTests
             Assert.Equal({"13", "14"}, Enumerable.Range(0, G.RowCount).Select(Function(R) Convert.ToString(G.GetRowCellValue(R, "bh"))).ToArray)
         End Sub)
         Dim Day = TestDb.Scalar("Select RDDate From GoodRecDlvH Where RDType = 2 And RDNo = " & D(0)).ToString
-        Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي اداره مركزي در حال استفاده طبقه دوم آقاي امين " & Day & " 15000000 15000000 1001 " & N & " 1405 1000000").ToArray,
+        Assert.Equal(D.Select(Function(N) "رايانه روميزي رايانه ها نقدي اداره مركزي در حال استفاده طبقه دوم آقاي امين " & Day & " 18750125 18750125 1001 " & N & " 1405 1000000").ToArray,
                      BuyConfigJobsTests.Rows("Select mc, zclb, zjfs, sybm, syqk, cfdd, bgry, rzrq, dj, zcyz, DetailCode, rdnouse, yearrdnouse, valdispose From As_zcMain Order By rdnouse").Split({" | "}, StringSplitOptions.None))
         Assert.Equal("94010002 رايانه روميزي", BuyConfigJobsTests.Rows("Select GoodCode, GoodName From Good Where CatCode = 9401"))
         Assert.Equal("12 | 2", BuyConfigJobsTests.Rows("Select bh From As_zcMain Order By rdnouse"))

@@ -133,13 +133,13 @@ ErrPart1:
         ' so "12.7" becomes 12 and "-2.5" becomes -3.
         zcmain.SL = CInt(Int(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("sl").FieldName))))
         zcmain.DW = EqGrid.GetRowCellValue(irow, EqGrid.Columns("dw").FieldName)
-        ' Val gives a Double, CSng rounds it to single precision and CLng rounds half to even, so
+        ' Val gives a Double and CLng rounds half to even, so
         ' "1234.5" becomes 1234 and "1235.5" becomes 1236.
-        zcmain.DJ = CLng(CSng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("dj").FieldName))))
-        zcmain.YZ = CLng(CSng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("zcyz").FieldName))))
-        zcmain.Ljzj = CLng(CSng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("ljzj").FieldName))))
-        zcmain.JZ = CLng(CSng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("zcjz").FieldName))))
-        zcmain.Jczl = CLng(CSng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("jczl").FieldName))))
+        zcmain.DJ = CLng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("dj").FieldName)))
+        zcmain.YZ = CLng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("zcyz").FieldName)))
+        zcmain.Ljzj = CLng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("ljzj").FieldName)))
+        zcmain.JZ = CLng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("zcjz").FieldName)))
+        zcmain.Jczl = CLng(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("jczl").FieldName)))
         zcmain.Zjff = EqGrid.GetRowCellValue(irow, EqGrid.Columns("zjff").FieldName)
         zcmain.Nx = CInt(Int(Val(EqGrid.GetRowCellValue(irow, EqGrid.Columns("nx").FieldName))))
         zcmain.Login = EqGrid.GetRowCellValue(irow, EqGrid.Columns("djrq").FieldName)
