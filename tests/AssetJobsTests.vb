@@ -160,6 +160,18 @@ Public Class AssetJobsTests
         Assert.Equal("1 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5 | 2 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5",
                      Rows("Select bh, mc, gbbh, zclb, sybm, sl, zcyz, zcjz, zjff, nx From As_zcMain Order By bh"))
     End Sub
+
+    ' An asset name whose good was given a lettered code on the goods screen, picked on the register screen and on the take-in screen: the goods code box shows its code and the name stays.
+    <Fact>
+    Public Sub AssetNameOfALetteredGoodCodeIsPicked()
+        Ui.Run(Sub() SQLLib.ExecuteX("Insert Into Good (GoodCode, GoodName, CountUnit, CatCode) Values (N'Z9401', N'ميز برش', N'عدد', 9401)"))
+        For Each Title In {"معرفی دارایی ثابت", "ورود مشخصات اموال و دارایی"}
+            Screen("اموال", Title, Sub(F)
+                Box(Of DevExpress.XtraEditors.LookUpEdit)(F, "CmbMC").EditValue = "ميز برش"
+                Assert.Equal("Z9401 ميز برش", Box(Of Control)(F, "txtGjbh").Text & " " & Box(Of Control)(F, "CmbMC").Text)
+            End Sub)
+        Next
+    End Sub
     Private Shared Function Prop(ByVal F As Object, ByVal Name As String) As Object
         Return F.GetType.GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).GetValue(F)
     End Function

@@ -207,7 +207,6 @@ Partial Public Class frmImportData
         If txtGjbh.Text.Trim <> "" Then
             If txtGjbh.Text.Trim <> "{نابرابر}" Then
                 Dim codeName As String
-                ' The text is converted to Long for the ByRef parameter, so it must be numeric.
                 codeName = RetGoodName(txtGjbh.Text)
                 Select Case codeName
                     Case ""
@@ -224,11 +223,11 @@ Partial Public Class frmImportData
     ''' <summary>
     ''' Returns the good's name, or "" when no good has this code.
     ''' </summary>
-    Function RetGoodName(ByRef GoodCode As Long) As String
+    Function RetGoodName(ByRef GoodCode As String) As String
         If Trim(GoodCode) <> "" Then
             Dim dt As DataTable
             Dim sql As String
-            sql = "Select  GoodName from Good where GoodCode = " & GoodCode.ToString
+            sql = "Select  GoodName from Good where GoodCode = N'" & GoodCode.Replace("'", "''") & "'"
             dt = SQLLib.SelectX(sql)
             If dt.Rows.Count > 0 Then
                 Return dt.Rows(0).Item("GoodName")

@@ -276,10 +276,10 @@ Public Class frmEquipmentInsert
         End If
     End Sub
 
-    Public Function RetGoodName(ByRef GoodCode As Long) As String
+    Public Function RetGoodName(ByRef GoodCode As String) As String
         Dim sqlstring As String
         If Trim(GoodCode) <> "" Then
-            sqlstring = "Select  GoodName from Good where GoodCode = " & GoodCode.ToString
+            sqlstring = "Select  GoodName from Good where GoodCode = N'" & GoodCode.Replace("'", "''") & "'"
             Dim dt As DataTable = JMPUB.SQLLib.SelectX(sqlstring, Nothing, "", True, 0, 200, False, False, 3600)
             If dt.Rows.Count > 0 Then
                 Return CStr(dt.Rows(0).Item("GoodName"))
