@@ -205,7 +205,8 @@ Public Class AssetJobsTests
                     " Where D.SystemCode = 15 And D.DocDesc Like N'" & Desc & "%' Order By I.DebtPrice Desc, I.AstAccCode")
     End Function
 
-    ' A repair of plate 101 from its edit screen posts its voucher (asset against the repairer) and raises its cost; a zero amount is refused. Returned later from its row, the cost goes back.
+    ' A repair of plate 101 from its edit screen posts its voucher (asset against the repairer) and raises its cost; a zero amount is refused. Returned later from its row, the cost goes back;
+    ' the return then deleted from its row takes its voucher and log row with it.
     <Fact>
     Public Sub RepairPostsItsVoucherAndRaisesTheCost()
         Ui.Run(Sub()
@@ -242,11 +243,17 @@ Public Class AssetJobsTests
                 Dim T = Application.OpenForms.OfType(Of Asset.Asset.Equipment.frmEquipmentTamir).Last
                 Box(Of Control)(T, "txtTamir").Text = ""
                 Assert.Equal({"مطمین هستید؟", " ! سند برگشت انتقال با موفقیت  زده شد "}, Shown(Sub() Click(T, "BtnRet")))
+                Assert.Equal("4000000 4000000", Rows("Select zcyz, zcjz From As_zcMain Where bh = N'101'"))
+                ' The return deleted from its row: its voucher and log row go, and the cost is raised again.
+                CType(Prop(T, "EqGrid"), DevExpress.XtraGrid.Views.Grid.GridView).FocusedRowHandle = 1
+                Assert.Equal({"مطمین هستید؟", " ! سند انتقال با موفقیت حذف شد "}, Shown(Sub() Click(T, "BtnDel")))
             Finally
                 U.Close()
             End Try
         End Sub)
-        Assert.Equal("4000000 4000000", Rows("Select zcyz, zcjz From As_zcMain Where bh = N'101'"))
+        Assert.Equal("12101  1000000 0 | 12301 1001 0 1000000", Voucher("الحاق"))
+        Assert.Equal("101 1000000", Rows("Select bh, Price From AS_RepairLog"))
+        Assert.Equal("5000000", Rows("Select zcyz From As_zcMain Where bh = N'101'"))
     End Sub
 
     ' Plate 102 sold from the main window's dispose screen: its voucher takes the cost and accumulated depreciation out against the buyer,

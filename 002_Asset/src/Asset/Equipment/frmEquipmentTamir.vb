@@ -175,7 +175,7 @@ TrapErr:
             End If
             ' Placeholders are {0} the row id, {1} the plate and {2} the price. For example, a
             ' price of 5,000,000 on a zcyz of 120,000,000 leaves 115,000,000.
-            What = String.Format("UPDATE As_zcMain SET zcyz = zcyz - {2}  FROM As_zcMain am  where bh ='{1}'  DELETE from AS_RepairLog WHERE id = {0} ",
+            What = String.Format("UPDATE am SET zcyz = zcyz - {2}  FROM As_zcMain am  where bh ='{1}'  DELETE from AS_RepairLog WHERE id = {0} ",
                                 EqGrid.GetFocusedRowCellValue("id"), Convert.ToString(EqGrid.GetFocusedRowCellValue("bh")).Replace("'", "''"), EqGrid.GetFocusedRowCellValue("Price"))
             command = String.Format(What, EqGrid.GetFocusedRowCellValue("bh"))
             ErrNum = JMPUB.SQLLib.ExecuteX(command, False, 200, False, True, 0, Tran)
