@@ -150,8 +150,8 @@ TrapErr:
     End Sub
 
     ''' <summary>
-    ''' Needs write access on right 713. The focused row's document is deleted first, then the asset
-    ''' value is reduced and the log row removed, all in one transaction.
+    ''' Needs write access on right 713. The focused row's document, if it has one, is deleted
+    ''' first, then the asset value is reduced and the log row removed, all in one transaction.
     ''' </summary>
     Private Sub BtnDel_Click(sender As Object, e As EventArgs) Handles BtnDel.Click
         Dim Tran As SqlClient.SqlTransaction
@@ -173,15 +173,15 @@ TrapErr:
             If ErrNum < 0 Then
                 GoTo TrapErr
             End If
-            ' Placeholders are {0} the row id, {1} the plate and {2} the price. For example, a
-            ' price of 5,000,000 on a zcyz of 120,000,000 leaves 115,000,000.
-            What = String.Format("UPDATE am SET zcyz = zcyz - {2}  FROM As_zcMain am  where bh ='{1}'  DELETE from AS_RepairLog WHERE id = {0} ",
-                                EqGrid.GetFocusedRowCellValue("id"), Convert.ToString(EqGrid.GetFocusedRowCellValue("bh")).Replace("'", "''"), EqGrid.GetFocusedRowCellValue("Price"))
-            command = String.Format(What, EqGrid.GetFocusedRowCellValue("bh"))
-            ErrNum = JMPUB.SQLLib.ExecuteX(command, False, 200, False, True, 0, Tran)
-            If ErrNum < 0 Then
-                GoTo TrapErr
-            End If
+        End If
+        ' Placeholders are {0} the row id, {1} the plate and {2} the price. For example, a
+        ' price of 5,000,000 on a zcyz of 120,000,000 leaves 115,000,000.
+        What = String.Format("UPDATE am SET zcyz = zcyz - {2}  FROM As_zcMain am  where bh ='{1}'  DELETE from AS_RepairLog WHERE id = {0} ",
+                            EqGrid.GetFocusedRowCellValue("id"), Convert.ToString(EqGrid.GetFocusedRowCellValue("bh")).Replace("'", "''"), EqGrid.GetFocusedRowCellValue("Price"))
+        command = String.Format(What, EqGrid.GetFocusedRowCellValue("bh"))
+        ErrNum = JMPUB.SQLLib.ExecuteX(command, False, 200, False, True, 0, Tran)
+        If ErrNum < 0 Then
+            GoTo TrapErr
         End If
 
         Tran.Commit()
