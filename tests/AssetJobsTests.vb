@@ -148,7 +148,7 @@ Public Class AssetJobsTests
                 Box(Of Control)(F, "dtpCcrq").Text = "1405/01/10"
                 Box(Of Control)(F, "dtpRzrq").Text = "1405/01/15"
                 Box(Of Control)(F, "txtSL").Text = "2"
-                Box(Of Control)(F, "txtdj").Text = "5000000"
+                Box(Of Control)(F, "txtdj").Text = "16777217"
                 If Plate <> "" Then
                     Box(Of Control)(F, "txtBH").Text = Plate
                     Assert.Equal({"شماره پلاک تکراری می باشد"}, Shown(Sub() Click(F, "BTNSave")))
@@ -157,7 +157,7 @@ Public Class AssetJobsTests
                 Assert.Equal({"ذخیره دارایی با موفقیت انجام شد!"}, Shown(Sub() Click(F, "BTNSave")))
             End Sub)
         Next
-        Assert.Equal("1 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5 | 2 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 10000000 10000000 روش خط مستقيم (خط مستقيم) 5",
+        Assert.Equal("1 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 33554434 33554434 روش خط مستقيم (خط مستقيم) 5 | 2 دستگاه تراش 94019001 ماشين آلات آزمون اداري 2 33554434 33554434 روش خط مستقيم (خط مستقيم) 5",
                      Rows("Select bh, mc, gbbh, zclb, sybm, sl, zcyz, zcjz, zjff, nx From As_zcMain Order By bh"))
     End Sub
 

@@ -165,12 +165,12 @@ Public Class frmEquipmentInsert
         AssetInfo.Rzrq = dtpRzrq.Text
         AssetInfo.SL = Int(Val(txtSL.Text))
         AssetInfo.DW = Cmbdw.Text
-        AssetInfo.DJ = CSng(Val(txtdj.Text))
-        AssetInfo.YZ = CSng(Val(txtyz.Text))
-        AssetInfo.Ljzj = CSng(Val(txtLjzj.Text))
+        AssetInfo.DJ = CDbl(Val(txtdj.Text))
+        AssetInfo.YZ = CDbl(Val(txtyz.Text))
+        AssetInfo.Ljzj = CDbl(Val(txtLjzj.Text))
 
-        AssetInfo.JZ = CSng(txtJZ.Text)
-        AssetInfo.Jczl = CSng(Val(TxtJczl.Text))
+        AssetInfo.JZ = CDbl(txtJZ.Text)
+        AssetInfo.Jczl = CDbl(Val(TxtJczl.Text))
         AssetInfo.Zjff = CMBZJFF.Text
         AssetInfo.Nx = Int(Val(TxtNx.Text))
         AssetInfo.Login = dtpLogin.Text
