@@ -159,14 +159,8 @@ Friend Class frmMakeBankDisk
         CopyBlankDBF()
         ' FillDSKKAR takes its rows from rsQ81 and FillDSKWOR from rsQ80. FillDSKWOR uses the
         ' progress bar that FillDSKKAR shows, so this order matters.
-        rsQ80 = New DataTable : rsQ81 = New DataTable
-        For Each Q As String In {"QR80_01", "QR81_01"}
-            Dim Cmd As New SqlClient.SqlCommand("EXEC " & Q & " @p0, @p1, @p2", JMPUB.Pub1.MyCn)
-            Cmd.Parameters.AddWithValue("@p0", Val(TxtYeeaar.Text))
-            Cmd.Parameters.AddWithValue("@p1", Val(txtMoonth))
-            Cmd.Parameters.AddWithValue("@p2", Val(txtBranch.Text))
-            Call New SqlClient.SqlDataAdapter(Cmd).Fill(If(Q = "QR80_01", rsQ80, rsQ81))
-        Next
+        rsQ80 = DevTools.ParamSelect("EXEC QR80_01 @p0, @p1, @p2", Nothing, Val(TxtYeeaar.Text), Val(txtMoonth), Val(txtBranch.Text))
+        rsQ81 = DevTools.ParamSelect("EXEC QR81_01 @p0, @p1, @p2", Nothing, Val(TxtYeeaar.Text), Val(txtMoonth), Val(txtBranch.Text))
         FillDSKKAR()
         FillDSKWOR()
         ' Compares the workshop totals against the sums over the employee rows, including dsk_num

@@ -165,12 +165,12 @@ Public Class frmEquipmentInsert
         AssetInfo.Rzrq = dtpRzrq.Text
         AssetInfo.SL = Int(Val(txtSL.Text))
         AssetInfo.DW = Cmbdw.Text
-        AssetInfo.DJ = CDbl(Val(txtdj.Text))
-        AssetInfo.YZ = CDbl(Val(txtyz.Text))
-        AssetInfo.Ljzj = CDbl(Val(txtLjzj.Text))
+        AssetInfo.DJ = Val(txtdj.Text)
+        AssetInfo.YZ = Val(txtyz.Text)
+        AssetInfo.Ljzj = Val(txtLjzj.Text)
 
         AssetInfo.JZ = CDbl(txtJZ.Text)
-        AssetInfo.Jczl = CDbl(Val(TxtJczl.Text))
+        AssetInfo.Jczl = Val(TxtJczl.Text)
         AssetInfo.Zjff = CMBZJFF.Text
         AssetInfo.Nx = Int(Val(TxtNx.Text))
         AssetInfo.Login = dtpLogin.Text
