@@ -45,4 +45,36 @@ Public Class RPTests
         Assert.Equal("#", Texts("t1"))
         Assert.Equal("1405", Texts("t23") & Texts("t22") & Texts("t21") & Texts("t20"))
     End Sub
+    ' With the settings' slash box ticked, the cheque opens with its payee line between slashes (the first setting is put back after).
+    <Fact>
+    Public Sub ChequePrintWrapsThePayeeInSlashesWhenTheSettingSaysSo()
+        Dim Payees As New List(Of String), First As Boolean
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   Dim F As New RP.frmRecPay_new With {.accessOpCode = 2}
+                   Dialogs.Answering(Sub() F.outcall(2, 1))
+                   F.StrCheqDate.Text = "1405/10/15"
+                   F.ntxtPrice.Value = 1000
+                   F.Description.Text = "در وجه شرکت پارس فولاد"
+                   For Each Opening In {1, 2}
+                       Dialogs.Answering(Of Form)(Sub() F.TlbChapCheq.PerformClick(),
+                           Sub(D)
+                               If TypeOf D Is RP.FrmCheqPrint Then
+                                   Dim P = CType(D, RP.FrmCheqPrint)
+                                   Payees.Add(CType(Members.Field(P, "LBL_Vajh"), Label).Text)
+                                   P.BeginInvoke(Sub()
+                                                     Members.Invoke(P.PIC_Settings, "OnClick", EventArgs.Empty)
+                                                     P.Close()
+                                                 End Sub)
+                               ElseIf TypeOf D Is RP.frmCheqSetting Then
+                                   Dim Slash = CType(Members.Field(D, "CH_Support"), CheckBox)
+                                   If Opening = 1 Then First = Slash.Checked : Slash.Checked = True Else Slash.Checked = First
+                                   D.BeginInvoke(Sub() CType(Members.Field(D, "BTN_Save"), Button).PerformClick())
+                               End If
+                           End Sub)
+                   Next
+                   F.Close()
+               End Sub)
+        Assert.Equal("//در وجه شرکت پارس فولاد//", Payees(1))
+    End Sub
 End Class

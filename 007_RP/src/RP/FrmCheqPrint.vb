@@ -169,8 +169,9 @@ Public Class FrmCheqPrint
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Load runs after OutCall has set TXT_Vajh, so this replaces the text TXT_Vajh_TextChanged
-        ' put in LBL_Vajh. The value placed here is never wrapped in the slashes.
+        ' put in LBL_Vajh. With the cslash setting on, the value placed here is wrapped in the slashes.
         LBL_Vajh.Text = IIf(chkdocdesc.Checked, _CheqDescription, _CheqHavaleh)
+        If cCharSupport Then LBL_Vajh.Text = "//" + LBL_Vajh.Text + "//"
     End Sub
 
     Public Function cMonth(ByVal s As Short) As String
@@ -840,6 +841,7 @@ Public Class FrmCheqPrint
         ' before OutCall has stored the values. The IsFormOpen check skips that call.
         If IsFormOpen(Me) Then
             LBL_Vajh.Text = IIf(chkdocdesc.Checked, _CheqDescription, _CheqHavaleh)
+            If cCharSupport Then LBL_Vajh.Text = "//" + LBL_Vajh.Text + "//"
         End If
     End Sub
 
