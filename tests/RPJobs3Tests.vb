@@ -3,7 +3,7 @@ Imports InvAcc
 Imports Xunit
 
 ' 007_RP, the jobs left on its ribbon tab "دريافت و پرداخت": the branch commission sheet, the references of a cheque entered by hand, a source typed,
-' a group of sources with a code that is no number, a cheque collected on a second status-change window.
+' a group of sources with a code that is no number, the last group of sources deleted, a cheque collected on a second status-change window.
 Public Class RPJobs3Tests
     Private Shared Sub FromRibbon(ByVal Button As String, ByVal Check As Action(Of Form))
         Ui.Run(Sub()
@@ -160,6 +160,26 @@ Public Class RPJobs3Tests
             Assert.Equal({"err ocured"}, RPJobsTests.Shown(Sub() F.cmdSave.PerformClick()))
         End Sub)
         Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From R_RpGroup Where grpDesc = N'گروه آزمون كد'")))
+    End Sub
+
+    ' The only group of sources, saved and then deleted: the emptied list puts the screen in insert mode (as it opens on an empty list), with
+    ' no message but the delete's question.
+    <Fact>
+    Public Sub DeletingTheLastGroupOfSourcesTurnsTheScreenToInsertMode()
+        Ui.Run(AddressOf TestDb.LoggedIn)
+        RPJobsTests.FromRibbon("معرفي گروه منابع مصارف", 0, Sub(G)
+            Dim F = CType(G, RP.frmSUseGroup)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.txtGroupCode.Text = "9861"
+            F.txtParentCode.Text = "1"
+            Members.Invoke(F, "txtParentCode_KeyDown", F.txtParentCode, New KeyEventArgs(Keys.Enter))
+            F.txtRPGroupDsc.Text = "گروه آزمون حذف"
+            Assert.Empty(RPJobsTests.Shown(Sub() F.cmdSave.PerformClick()))
+            Assert.Equal("اضافه", F.cmdIns.Text)
+            Assert.Equal({"آيا مطمئن به حذف هستيد ؟"}, Yes(Sub() F.cmdDel.PerformClick()))
+            Assert.Equal("انصراف", F.cmdIns.Text)
+        End Sub)
+        Assert.Equal(0, CInt(TestDb.Scalar("Select Count(*) From R_RpGroup Where GrpCode = 9861")))
     End Sub
 
     ' A received cheque listed on two windows of "تغيير وضعيت دريافتي": collected on the second, then refused on the first, whose error list

@@ -53,7 +53,7 @@ Friend Class frmSUseGroup
         If adcRPTypeSource.Count = 0 Then
             adcRPTypeSource.ResetBindings(False)
             adcRPTypeSource.DataSource = JMPUB.SQLLib.UseX("R_vwRpGroup", " grpParentCode IS NOT NULL ")
-            If CBool(adcRPTypeSource.DataSource) Then
+            If adcRPTypeSource.Count = 0 Then
                 cmdIns_Click(cmdIns, New System.EventArgs())
             End If
         End If
