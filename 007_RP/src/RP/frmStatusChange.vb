@@ -285,7 +285,7 @@ Trap:
 
 RollbackTrn:
         '-- Rollback Transaction
-        trn.Rollback()
+        If trn IsNot Nothing Then trn.Rollback()
 
         Sqlstr = "CmdSAve: Can't Complete The Operations!"
         Call PushErr(Sqlstr, hPTR)
