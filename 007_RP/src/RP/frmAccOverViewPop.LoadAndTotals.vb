@@ -112,8 +112,12 @@ Partial Class frmAccOverViewPop
 
         view = New DataView
         view = DataTable.DefaultView
-        ' With no inventory rows the method returns here, so the fiscal year and date fields are
-        ' left unset.
+        _FinancYear = Trim(objYear.Financyear)
+        _SDocDate = NtoD(objYear.StartDate)
+        ' End date is today, capped at the fiscal year's end: once today is past the year's end,
+        ' the year's end date is used instead.
+        _EDocDate = IIf(DtoN(curDate) <= objYear.EndDate, curDate, NtoD(objYear.EndDate))
+        ' With no inventory rows the method returns here, leaving the inventory detail range unset.
         If view.Count = 0 Then
             Exit Sub
         End If
@@ -125,13 +129,6 @@ Partial Class frmAccOverViewPop
         view.Sort = "Detailcode DESC"
         TmpTcost = view(0).Item("Detailcode")
         view.Dispose()
-
-
-        _FinancYear = Trim(objYear.Financyear)
-        _SDocDate = NtoD(objYear.StartDate)
-        ' End date is today, capped at the fiscal year's end: once today is past the year's end,
-        ' the year's end date is used instead.
-        _EDocDate = IIf(DtoN(curDate) <= objYear.EndDate, curDate, NtoD(objYear.EndDate))
 
     End Sub
 
