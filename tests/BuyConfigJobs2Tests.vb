@@ -36,7 +36,7 @@ Public Class BuyConfigJobs2Tests
     End Sub
     ' A circular of three goods copied as new ("ثبت مشابه"), its first good deleted before the copy and its second after it: the copy is saved
     ' with the third good alone, and the circular it was copied from keeps all three (purchase and sales award circulars); likewise a credit circular
-    ' copied from a purchase circular.
+    ' copied from a purchase circular. The purchase screens' first deletion is the grid's own (a whole row selected).
     <Fact>
     Public Sub CircularCopiedAsNewWithGoodsDeletedKeepsItsSource()
         Ui.Run(Sub()
@@ -51,7 +51,7 @@ Public Class BuyConfigJobs2Tests
             Dim C = CType(F, Buy.frmBCircular)
             CopiedAsNew("BGoodAward", C.FlexDetail, C.FlexGood, C.ToolStripNew, C.ToolStripSimNew, C.ToolStripSave, C.mskTodate,
                         Sub(R)
-                            C.FlexDetail.Row = R : C.FlexDetail.Col = 2
+                            If R = 1 Then C.FlexDetail.Select(R, 0, R, C.FlexDetail.Cols - 1) Else C.FlexDetail.Row = R : C.FlexDetail.Col = 2
                             Members.Invoke(C.FlexDetail, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                         End Sub)
             ' The source (purchase circular 1, as the fresh database numbers it) copied twice as a credit circular, its first good deleted from
@@ -64,7 +64,7 @@ Public Class BuyConfigJobs2Tests
                 Dim W = Application.OpenForms.OfType(Of Buy.frmBCircularWithCredit).Single
                 Try
                     If K = 2 Then
-                        W.FlexDetail.Row = 1 : W.FlexDetail.Col = 2
+                        W.FlexDetail.Select(1, 0, 1, W.FlexDetail.Cols - 1)
                         Members.Invoke(W.FlexDetail, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                     End If
                     Assert.Equal({".اطلاعات ثبت گرديد"}, AssetJobsTests.Shown(Sub() W.ToolStripSave.PerformClick()))

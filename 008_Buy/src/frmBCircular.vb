@@ -586,8 +586,10 @@ RollBackLabel:
         Text = ""
         HeaderSource.RemoveFilter()
     End Sub
-    Private Sub FlexDetail_AfterDeleteRow(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FlexDetail.AfterDeleteRow
-        FlexDetail.TextMatrix(FlexDetail.Row, ClFlag) = "DELETE"
+    Private Sub FlexDetail_BeforeDeleteRow(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FlexDetail.BeforeDeleteRow
+        FlexDetail.TextMatrix(e.Row, ClFlag) = "DELETE"
+        FlexDetail.RowHidden(e.Row) = True
+        e.Cancel = True
     End Sub
     Private Sub ToolStripcredit_Click(sender As Object, e As EventArgs) Handles ToolStripcredit.Click
         Dim Inst As New frmBCircularWithCredit

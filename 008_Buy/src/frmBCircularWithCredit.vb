@@ -921,8 +921,10 @@ termerr:
 
   End Sub
 
-  Private Sub FlexDetail_AfterDeleteRow(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FlexDetail.AfterDeleteRow
-    FlexDetail.TextMatrix(FlexDetail.Row, ClFlag) = "DELETE"
+  Private Sub FlexDetail_BeforeDeleteRow(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles FlexDetail.BeforeDeleteRow
+    FlexDetail.TextMatrix(e.Row, ClFlag) = "DELETE"
+    FlexDetail.RowHidden(e.Row) = True
+    e.Cancel = True
 
   End Sub
 
