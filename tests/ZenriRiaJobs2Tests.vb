@@ -190,7 +190,7 @@ Public Class ZenriRiaJobs2Tests
 
     ' A quota (سهمیه بندی کالا, new): saved without goods it is refused; its goods are not picked before its kind; with its centre taken off the list again
     ' it is refused for no one; 5 of Z9401 per invoice line at centre 1 (picked again) is saved active with its good and centre, and listed by a search
-    ' whose range holds its whole period.
+    ' whose range holds its whole period, and by one for two goods, Z9401 among them.
     <Fact>
     Public Sub QuotaIsSavedWithItsGoodAndCentre()
         J.Parties()
@@ -221,6 +221,17 @@ Public Class ZenriRiaJobs2Tests
                 CType(Members.Field(H, "enddate"), JALNETIXCalendar).TextDate = "1500/01/01"
                 J.Click(H, "radMenuItem1")
                 Dim G = CType(Members.Field(H, "gridProd"), Janus.Windows.GridEX.GridEX)
+                Assert.Equal({Pub1.curDate & " 1499/12/29 5.00"}, ZenriRiaJobs3Tests.Lines(G, "StartDate", "EndDate", "LimitAmount"))
+                ' Searched again for Z9402 and Z9401 picked together (the list sorted by code, last first): the quota of Z9401 is listed.
+                Dialogs.Answering(Of ZenriRia.UC.FrmShowDataSelector)(Sub() J.Click(H, "radButton2"),
+                    Sub(S)
+                        Dim P = CType(Members.Field(S, "gridEX1"), Janus.Windows.GridEX.GridEX)
+                        P.Sort(P.Columns("ID"), System.ComponentModel.ListSortDirection.Descending)
+                        For Each I In Enumerable.Range(0, P.RowCount).Where(Function(X) CStr(P.GetRow(X).Cells("ID").Value).Trim Like "Z940[12]")
+                            P.Row = I : P.CurrentRow.Cells(0).Value = True
+                        Next
+                        J.Click(S, "uiButton1")
+                    End Sub)
                 Assert.Equal({Pub1.curDate & " 1499/12/29 5.00"}, ZenriRiaJobs3Tests.Lines(G, "StartDate", "EndDate", "LimitAmount"))
             End Sub)
         Assert.Equal({"5.00 1 1 Z9401 1 3"}, J.Rows("Select l.LimitAmount, l.LimitType, l.LimitStatus, g.GoodCode, d.PCode, d.PGroupID From S_SalesLimitation l Join S_SaleLimitationGoodCode g On g.LimitID = l.LimitID" &
