@@ -103,6 +103,21 @@ Public Class InvAccTests
         End Sub)
     End Sub
 
+    ' A parent code typed with letters on "معرفي گروه منابع مصارف" (Enter in its box) finds no group: the code becomes 0 and the name empty.
+    <Fact>
+    Public Sub ParentCodeWithLettersFindsNoGroup()
+        RPJobsTests.FromRibbon("معرفي گروه منابع مصارف", 0, Sub(G)
+            Dim F = CType(G, RP.frmSUseGroup)
+            If F.cmdIns.Text = "اضافه" Then F.cmdIns.PerformClick()
+            F.txtParentCode.Text = "1"
+            Members.Invoke(F.txtParentCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Equal("منابع", F.txtParentDesc.Text)
+            F.txtParentCode.Text = "ab"
+            Assert.Empty(RPJobsTests.Shown(Sub() Members.Invoke(F.txtParentCode, "OnKeyDown", New KeyEventArgs(Keys.Enter))))
+            Assert.Equal({"0", ""}, {F.txtParentCode.Text, F.txtParentDesc.Text})
+        End Sub)
+    End Sub
+
     ' A stored report over Z_Systems: the tree shows it in its group, a click opens its parameter screen, View runs it.
     <Fact>
     Public Sub ReportTreeOpensAReportThatRunsIntoTheView()

@@ -176,9 +176,10 @@ Friend Module Dsc_Srch
             Dim _dataview As DataView = New DataView(JMPUB.SQLLib.SelectX(str))
             If Not IsNothing(strcode) Then
                 _dataview.Sort = "SCode"
-                ' strcode is joined into the filter without quotes, so it must be numeric text.
-                ' For example, "12" gives " SCode = 12".
-                _dataview.RowFilter = " SCode = " + strcode
+                ' strcode is compared with the code as text, quoted with its quotes doubled, so text that
+                ' is no code (letters for a numeric code) finds nothing. For example, "12" gives
+                ' " Convert(SCode, 'System.String') = '12'".
+                _dataview.RowFilter = " Convert(SCode, 'System.String') = '" + Replace(strcode, "'", "''") + "'"
             End If
             ' When nothing matches, the code becomes 0 and the description becomes empty.
             If _dataview.Count > 0 Then
