@@ -199,11 +199,11 @@ Friend Class frmObvTotAllDoc
         '-----------------------------------------------------------------
         sqlstr = "AF15_P1 " & AccCode.Text & " , '" & Replace(FinancYear.Text, "'", "''") & "' , "
         ' Only the financial year goes in quoted, with single quotes doubled; the dates, type and
-        ' cost centres go in through Str as numbers.
+        ' cost centres go in through Str as numbers (an empty cost centre as 0).
         sqlstr = sqlstr & Str(Sdate1) & " , " & Str(Edate) & " , "
         sqlstr = sqlstr & Str(DocType) & " , "
-        sqlstr = sqlstr & Str(txtFcost.Text) & " , "
-        sqlstr = sqlstr & Str(txtTcost.Text)
+        sqlstr = sqlstr & Str(Val(txtFcost.Text)) & " , "
+        sqlstr = sqlstr & Str(Val(txtTcost.Text))
         RsA = JMPUB.SQLLib.SelectX(sqlstr)
         ' With no rows, the earlier grid, totals and state stay as they were.
         If RsA.Rows.Count = 0 Then
