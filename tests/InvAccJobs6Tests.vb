@@ -2,7 +2,7 @@ Imports JMPUB
 Imports InvAcc
 Imports Xunit
 
-' 012's second voucher after a save and trial balance defaults, 013's receipt dated outside the year, stocktaking count typed, category rows saved.
+' 012's second voucher after a save and trial balance defaults, 013's receipt dated outside the year, stocktaking count typed, category rows saved, a receipt's failed relation request.
 Public Class InvAccJobs6Tests
     ' A voucher of two lines (11101 debtor, 61101 creditor, detail 1001) started from the number box with Enter and saved; returns its number.
     Private Shared Function VoucherSaved(ByVal D As Mali.frmAccDocuments, ByVal Desc As String) As Integer
@@ -44,6 +44,22 @@ Public Class InvAccJobs6Tests
             GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
             G.mseStrDate.Text = "1404/05/05"
             Assert.Equal({" تاريخ در محدوده سال مالي 1405 نيست"}, GoodInOutTests.Shown(Sub() G.cmdSave.PerformClick()))
+        End Sub)
+    End Sub
+
+    ' "ارجاع سربرگ" of a saved receipt stops at its relation procedures (not written here); the relation list it made on the connection is dropped
+    ' again, so the next request can make it anew.
+    <Fact>
+    Public Sub ReceiptRelationThatFailsLeavesNoListBehind()
+        MainTests.FromRibbon("حسابداري انبار", "رسيد انبار", Sub(F)
+            Dim G = CType(F, frmGoodInOut)
+            GoodInOutTests.Shown(Sub() G.cmdNew.PerformClick())
+            Assert.Empty(GoodInOutTests.Shown(Sub()
+                                                   GoodInOutTests.Typed(G, 1, 5, "1001") : GoodInOutTests.Typed(G, 1, 13, "1")
+                                                   G.cmdSave.PerformClick()
+                                               End Sub))
+            GoodInOutTests.Shown(Sub() G.HeaderRelation.PerformClick())
+            Assert.True(IsDBNull(TestDb.Scalar("Select Object_Id('tempdb..#RelatedObjects')")))
         End Sub)
     End Sub
 

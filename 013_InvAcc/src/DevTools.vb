@@ -412,6 +412,7 @@ Err_:
             End If
         End If
 Err_1:
+        ExecuteX("If Object_Id('tempdb..#RelatedObjects') Is Not Null Drop Table #RelatedObjects", ErrLevel:=ErrLevel + 1)
         QueryErrors(False)
     End Function
 #End Region
