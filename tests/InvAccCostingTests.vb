@@ -350,7 +350,7 @@ Public Class InvAccCostingTests
         End Try
     End Sub
     ' The overall discrepancy of stock account 11102 (priced stock 1000 + 200 - 400, no voucher yet) is posted only within the tolerance;
-    ' the fix listed on the delete screen is deleted with its voucher.
+    ' the fix listed on the delete screen, ticked by select-all again after a reload, is deleted with its voucher.
     <Fact>
     Public Sub DiscrepancyWithinTheToleranceIsPostedAndItsFixDeleted()
         AccountEntered(111, 11102, "موجودي مواد")
@@ -376,6 +376,8 @@ Public Class InvAccCostingTests
                        Sub(F)
                            F.cmdAction(2).PerformClick()
                            Assert.Equal("1405/09/20", F.vsArticle.TextMatrix(F.vsArticle.Rows - 1, 4))
+                           F.chkAllSelect.CheckState = CheckState.Checked
+                           F.cmdAction(2).PerformClick()
                            F.chkAllSelect.CheckState = CheckState.Checked
                            Assert.Equal({"حذف اسناد مغايرت مورد نظر انجام شد."}, Dialogs.Answering(Sub() F.cmdAction(1).PerformClick()).ToArray())
                            Assert.Equal(1, F.vsArticle.Rows)

@@ -143,6 +143,9 @@ Err1:
 
         ' Single quotes in the year are doubled before it goes into the filter.
         If Not ReportFGOLE(strADO, vsArticle, " FinancYear='" & Replace(Trim(FinancYear_), "'", "''") & "'", False, True, False, -1, Err_Renamed, Nothing, "") Then GoTo Err1
+        ' The reloaded rows come unticked: the count and the select-all box start again with them.
+        ColSelectNumber = 0
+        chkAllSelect.CheckState = System.Windows.Forms.CheckState.Unchecked
         Exit Sub
 Err_Renamed:
         Dim ErrObj As ErrObject
