@@ -41,7 +41,7 @@ Public Class SaleDistTests
                              End Sub)
     End Sub
 
-    ' Date, sender, receiver and status applied to the chosen invoice are saved as its FactDeliveries row; the other stays undelivered.
+    ' Date, sender, receiver and status applied to the chosen invoice are saved as its FactDeliveries row; the other stays undelivered; saved again, it keeps its send time.
     <Fact>
     Public Sub SaveKeepsTheDistributionOfTheChosenInvoices()
         Invoices()
@@ -59,10 +59,16 @@ Public Class SaleDistTests
                                                                 End Sub))
                                  Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Of Form)(Sub() D.cmdsave.PerformClick(), Sub(E) E.Close()))
                                  Assert.Equal("9201 توزیع شده", D.GV.GetRowCellValue(R, "FactNo") & " " & D.GV.GetRowCellValue(R, "statusDesc"))
+                                 ' sent at 8:30: loaded again and saved again, the delivery keeps its send time
+                                 SQLLib.ExecuteX("Update FactDeliveries Set TimeSend = N'8:30' Where TypeNo = 12 And idFact = 9201")
+                                 R = Array.IndexOf(Load(D, "").Select(Function(L) L.Split(" "c)(0)).ToArray, "9201")
+                                 Assert.Equal("8:30", D.GV.GetRowCellValue(R, "TimeSend"))
+                                 D.GV.SetRowCellValue(R, "Sel", True)
+                                 Assert.Equal({".ثبت انجام شد"}, Dialogs.Answering(Of Form)(Sub() D.cmdsave.PerformClick(), Sub(E) E.Close()))
                              End Sub)
         Dim Rows As DataTable = Nothing
-        Ui.Run(Sub() Rows = SQLLib.SelectX("Select idFact, STATUS, dbo.MtoS(StrDate) As D, Sender, receiver From FactDeliveries Where TypeNo = 12 And idFact Between 9201 And 9203"))
-        Assert.Equal({"9201 1 1405/09/07 راننده الف انباردار"}, Rows.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray)
+        Ui.Run(Sub() Rows = SQLLib.SelectX("Select idFact, STATUS, dbo.MtoS(StrDate) As D, Sender, receiver, TimeSend From FactDeliveries Where TypeNo = 12 And idFact Between 9201 And 9203"))
+        Assert.Equal({"9201 1 1405/09/07 راننده الف انباردار 8:30"}, Rows.Rows.Cast(Of DataRow).Select(Function(R) String.Join(" ", R.ItemArray)).ToArray)
     End Sub
 
     ' The print previews report 501035 for the listed invoices, with their routes, under the user's name.

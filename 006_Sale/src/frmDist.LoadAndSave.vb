@@ -119,7 +119,7 @@ Partial Friend Class frmDist
                                               F.DetailCode2, F.FactPrice, F.creditDays, dbo.MtoS( isnull(FD.strDate,GETDATE() )) AS strDateDist, FD.visitor, FD.Status, FD.receiver,FD.Sender,
                                                D1.DetailAccDesc AS DetailAccDesc1 , D2.DetailAccDesc AS DetailAccDesc2,F.FactPrice,
                                                case  isnull(status,4) WHEN  1 then 'توزیع شده'  WHEN 4 THEN  'صدور فاکتور' ELSE '' END AS statusDesc ,
-                                               FD.latitude, FD.latitude, FD.longitude, FD.rejectReason, FD.cashDelivery, concat(DATEPART(HOUR, GETDATE()) , ':' , DATEPART(MINUTE, GETDATE())) as TimeSend , FD.DeliverNumber, FD.HasReject, FD.CompeletDeliver, FD.Descreption, FD.LocationStatus,HasAccounting
+                                               FD.latitude, FD.latitude, FD.longitude, FD.rejectReason, FD.cashDelivery, isnull(FD.TimeSend, concat(DATEPART(HOUR, GETDATE()) , ':' , DATEPART(MINUTE, GETDATE()))) as TimeSend , FD.DeliverNumber, FD.HasReject, FD.CompeletDeliver, FD.Descreption, FD.LocationStatus,HasAccounting
                                               FROM Fact   F LEFT OUTER JOIN FactDeliveries FD ON  FD.TypeNo = F.TypeNo AND  F.FinancYear = FD.FinancYear AND  F.FactNo = FD.idFact 
                                                LEFT OUTER JOIN A_DetailAccIdent D1 ON F.DetailCode1 = D1.DetailAccCode LEFT OUTER join A_DetailAccIdent D2 ON F.DetailCode2 = D2.DetailAccCode
                                              LEFT OUTER join CompanyPersonIdent CP ON D1.DetailAccCode = CP.CompanyCode
