@@ -8,7 +8,7 @@ Public Class InvSaleJobs2Tests
     End Function
 
     ' Invoice credit days (frmFactCreditDays): a missing delay percentage is refused; then the chosen customer group's invoice issued
-    ' from an approved request (011's sales manager: ZenriRiaJobs5Tests.Sold) shows what was collected against it, what remains, and the days left to its due date.
+    ' from an approved request (011's sales manager: ZenriRiaJobs5Tests.Sold) shows what was collected against it in the collection range, what remains, and the days left to its due date.
     <Fact>
     Public Sub InvoiceCreditDaysShowWhatIsCollectedAndWhatRemains()
         Dim No = ZenriRiaJobs5Tests.Sold()
@@ -65,6 +65,11 @@ Public Class InvSaleJobs2Tests
                                  ' The invoice is dated today with no credit days: due the day before, no days left.
                                  Assert.Equal({CStr(No), "3000", "4000", DateConvert.NtoD(Pub1.curDateN - 1)}, {CStr(R("FactNo")), CStr(R("RecPrice")), CStr(R("MandehPrice")), CStr(R("SaresidDateStr"))})
                                  Assert.Equal(0L, CLng(R("TakhirDays")))
+                                 ' collected today: a collection range from tomorrow counts nothing against it
+                                 C(F, "TxtRecFdate").Text = DateConvert.NtoD(Pub1.curDateN + 1)
+                                 Assert.Empty(Dialogs.Answering(Sub() C(F, "CmdRet").PerformClick()))
+                                 R = CType(C(F, "MGrid").DataSource, DataTable).Rows(0)
+                                 Assert.Equal({"0", "7000"}, {CStr(R("RecPrice")), CStr(R("MandehPrice"))})
                              End Sub)
     End Sub
     ' Automatic invoices (frmFactAuto) for two orders of customer 9403 (ZenriRiaJobs5Tests.Entered) saved and approved on 011's sales manager: in the
