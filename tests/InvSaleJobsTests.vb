@@ -263,6 +263,29 @@ Public Class InvSaleJobsTests
         Assert.Empty(Rows("Select GrpDesc From A_AccGroup Where GrpCode = 97"))
     End Sub
 
+    ' The last detail account deleted on the accounts tree: the tree is built again without it, its total selected, with no error and the cursor back.
+    <Fact>
+    Public Sub AccountTreeDeletesTheLastDetailAccount()
+        Ui.Run(Sub()
+                   TestDb.LoggedIn()
+                   SQLLib.ExecuteX("Select * Into AstKeep From A_AstAccIdent Delete From A_AstAccIdent Where AstAccCode <> 11101")
+               End Sub)
+        Try
+            MainTests.FromRibbon("فروش", "نمودار درختي حسابها",
+                                 Sub(F)
+                                     Dim T = CType(F, Sale.frmAccTree), N = T.TreeView1.Nodes.Find("Ast11101", True)(0)
+                                     N.EnsureVisible()
+                                     Members.Invoke(T.TreeView1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, N.Bounds.X + 2, N.Bounds.Y + N.Bounds.Height \ 2, 0))
+                                     Assert.Equal({"آيا مطمئن هستيد؟"}, Confirming(Sub() T.mAccDel.PerformClick()))
+                                     Assert.Equal("T111", T.TreeView1.SelectedNode.Name)
+                                     Assert.Equal(Cursors.Default, T.Cursor)
+                                 End Sub)
+            Assert.Empty(Rows("Select AstAccCode From A_AstAccIdent"))
+        Finally
+            Ui.Run(Sub() SQLLib.ExecuteX("Insert Into A_AstAccIdent Select * From AstKeep Where AstAccCode Not In (Select AstAccCode From A_AstAccIdent) Drop Table AstKeep"))
+        End Try
+    End Sub
+
     ' Types a grid cell as a user does: starts its editor, writes, ends the edit.
     Private Shared Sub Typed(ByVal G As Object, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
         G.Select(Row, Col)

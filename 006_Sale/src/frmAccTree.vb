@@ -46,19 +46,19 @@ Friend Class frmAccTree
         ' Also runs again from RefTree, so the root and type nodes are added again after
         ' Nodes.Clear.
         rsA_AccGroup.DataSource = UseX("A_AccGroup", "", Nothing, "", 0, 200, False, 3600)
-        ' If any of the four tables is empty, loading stops here. The tree keeps only the levels
-        ' already built, and the cursor is not reset.
-        If rsA_AccGroup.Count = 0 Then MsgBox("error open A_AccGroup") : Exit Sub
+        ' If any of the four tables fails to open, loading stops here (an empty one, e.g. once its
+        ' last account is deleted, loads as no nodes). The cursor is not reset.
+        If SqlError < 0 Then MsgBox("error open A_AccGroup") : Exit Sub
 
         rsA_AccSubGroup.DataSource = UseX("A_AccSubGroup", "", Nothing, "", 0, 200, False, 3600)
-        If rsA_AccSubGroup.Count = 0 Then MsgBox("error open A_AccSubGroup") : Exit Sub
+        If SqlError < 0 Then MsgBox("error open A_AccSubGroup") : Exit Sub
 
 
         rsA_TotalAccIdent.DataSource = UseX("A_TotalAccIdent", "", Nothing, "", 0, 200, False, 3600)
-        If rsA_TotalAccIdent.Count = 0 Then MsgBox("error open A_TotalAccIdent") : Exit Sub
+        If SqlError < 0 Then MsgBox("error open A_TotalAccIdent") : Exit Sub
 
         rsA_AstAcc.DataSource = UseX("A_AstAccIdent", "", Nothing, "", 0, 200, False, 3600)
-        If rsA_AstAcc.Count = 0 Then MsgBox("error open A_AstAccIdent") : Exit Sub
+        If SqlError < 0 Then MsgBox("error open A_AstAccIdent") : Exit Sub
         '=========================================================
         part1 = "G"
         ' Sorting by code makes siblings appear in code order.
