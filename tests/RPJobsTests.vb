@@ -533,7 +533,7 @@ Public Class RPJobsTests
         Assert.Equal(9461, CInt(TestDb.Scalar("Select TGCode From Fact Where TypeNo = 12 And FinancYear = N'1405' And FactNo = 9461")))
     End Sub
 
-    ' The cheque printer's list (its report button): the cheque just printed is found by its payee and marked bounced.
+    ' The cheque printer's list (its report button): the cheque just printed twice is found by its payee and one of the two marked bounced.
     ' The list is the printer's own file (data, beside the program), kept from run to run: the payee is one of this run.
     <Fact>
     Public Sub PrintedChequeIsListedByItsPayeeAndItsStateIsSet()
@@ -555,8 +555,11 @@ Public Class RPJobsTests
                 Sub(D)
                     If TypeOf D Is RP.FrmCheqPrint Then
                         Dim P = CType(D, RP.FrmCheqPrint)
-                        P.button1.PerformClick()
-                        Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text = "cheque.mrt").Close()
+                        ' printed twice: two cheques in the list
+                        For Each I In {1, 2}
+                            P.button1.PerformClick()
+                            Application.OpenForms.Cast(Of Form).Single(Function(X) X.Text = "cheque.mrt").Close()
+                        Next
                         P.BeginInvoke(Sub()
                                           Members.Invoke(P.PIC_Report, "OnClick", EventArgs.Empty)
                                           P.Close()
@@ -569,7 +572,7 @@ Public Class RPJobsTests
                         Members.Invoke(Members.Field(D, "_PIC_SetState"), "OnClick", EventArgs.Empty)
                         CType(Members.Field(D, "_CMB_State"), ComboBox).SelectedIndex = 1
                         CType(Members.Field(D, "_BTN_SetState"), Button).PerformClick()
-                        States.Add(Convert.ToString(Grid.Rows(0).Cells("state").Value))
+                        States.Add(Convert.ToString(Grid.Rows(0).Cells("state").Value) & ":" & Convert.ToString(Grid.Rows(1).Cells("state").Value))
                       Catch Ex As Exception
                         States.Add(Ex.ToString)
                       Finally
@@ -580,7 +583,7 @@ Public Class RPJobsTests
             Assert.Empty(Boxes)
             F.Close()
         End Sub)
-        Assert.Equal({"1:7700000", "برگشت خورد"}, States)
+        Assert.Equal({"2:7700000", "برگشت خورد:"}, States)
     End Sub
 
     ' The cheque printer's settings: a font size saved is what the settings show when opened again (the first size is put back after),

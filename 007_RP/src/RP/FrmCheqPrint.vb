@@ -359,7 +359,8 @@ Public Class FrmCheqPrint
         ' the template still leaves the cheque recorded. If the insert itself throws, no report is
         ' shown and button1_Click re-enables the button.
         Dim cmd As Object = New SQLiteCommand("insert into ChequeList (id,regdate,mablagh,sarresid,havale) values (@id,@regdate,@mablagh,@sarresid,@havale)", Connection)
-        cmd.Parameters.AddWithValue("id", JMPUB.Pub1.curDate)
+        ' The id is the date and the time of the print, so the list's state and delete reach this cheque alone.
+        cmd.Parameters.AddWithValue("id", JMPUB.Pub1.curDate & " " & Now.ToString("HH:mm:ss.fff"))
         cmd.Parameters.AddWithValue("regdate", JMPUB.Pub1.curDate)
         ' The amount is stored as plain digits, so "1,234,567" becomes "1234567".
         cmd.Parameters.AddWithValue("mablagh", TXT_Amount.Text.Replace(",", ""))
